@@ -1,0 +1,144 @@
+Imports BELMEVEL.Reports.Data
+
+<Serializable()> _
+Partial Public Class DlgCRBankReconcilie
+    Inherits BaseDlgReportCustomize
+    Implements IReportCustomizeDialog
+    ''' <summary>
+    ''' Keeps the last non-empty ledger result; an empty query leaves the previous table in place.
+    ''' </summary>
+    Private dtLedger As DataTable
+
+#Region "Declaration"
+    ''' <summary>
+    ''' Assigned only in UpdateControls, which must run before UpdateReportParameters writes into
+    ''' it.
+    ''' </summary>
+    Public DisplayOptions As ParamDayBook
+    Private sWindowID As String
+#End Region
+
+    Public Sub New(ByVal prop As ParamDayBook, ByVal strWindowID As String, Optional ByVal bFontTab As Boolean = True, Optional ByVal bChartTab As Boolean = True, Optional ByVal bDateTab As Boolean = True, Optional ByVal eTab As eTabIndex = 3, Optional ByVal iUserTabIndex As Integer = 0, Optional ByVal selectControl As Object = Nothing)
+        MyBase.New(DirectCast(prop, ParamBase), strWindowID, bFontTab, bChartTab, bDateTab, eTab, iUserTabIndex, selectControl)
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+        sWindowID = strWindowID
+    End Sub
+
+#Region "Component designer generated codes"
+
+#End Region
+
+#Region " Events / Methods "
+
+    Public Function GetObjectToSerialize() As Object Implements IReportCustomizeDialog.GetObjectToSerialize
+        Return Me.DisplayOptions
+    End Function
+
+    Public Function GetReportWindowID() As String Implements IReportCustomizeDialog.GetReportWindowID
+        Return Me.sWindowID
+    End Function
+
+    Public Sub UpdateControls(ByVal prop As Object) Implements IReportCustomizeDialog.UpdateControls
+        'Code to update modal properties
+        Me.DisplayOptions = CType(prop, ParamDayBook)
+        ChkNarration.Checked = Me.DisplayOptions.ShowNarration
+        ChkReconcilie.Checked = Me.DisplayOptions.Reconcilie
+        ' The ledger list is rebuilt on every call and ends with the first ledger selected.
+        Call FillLedgerCombo()
+    End Sub
+
+    Public Sub UpdateReportParameters() Implements IReportCustomizeDialog.UpdateReportParameters
+        Me.DisplayOptions.ShowNarration = ChkNarration.Checked
+        Me.DisplayOptions.Reconcilie = ChkReconcilie.Checked
+        Me.DisplayOptions.DayBookAccKey = CStr(Me.CboLedger.SelectedValue)
+        ' For any ledger but the first, both flags come from Enabled, which
+        ' CboLedger_SelectedIndexChanged sets False, so both are saved as False; the assignments
+        ' above only stand for the first ledger.
+        If Me.CboLedger.SelectedIndex = 0 Then
+            Me.DisplayOptions.ShowNarration = ChkNarration.Checked
+            Me.DisplayOptions.Reconcilie = ChkReconcilie.Checked
+            Me.DisplayOptions.DayBookAccKey = CStr(Me.CboLedger.SelectedValue)
+        Else
+            Me.DisplayOptions.ShowNarration = ChkNarration.Enabled
+            Me.DisplayOptions.Reconcilie = ChkReconcilie.Enabled
+            Me.DisplayOptions.DayBookAccKey = CStr(Me.CboLedger.SelectedValue)
+        End If
+    End Sub
+#End Region
+
+    '**********
+    '<PURPOSE>   Adds Pnl controls to collection
+    '**********
+    Private Sub DlgCRBankReconcilie_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Call AddControlsToCollection()
+    End Sub
+
+    '<PURPOSE>   Fill the Ledname combo with the Ledger names
+    Private Sub FillLedgerCombo()
+        Dim strQueryValue As String
+
+        Dim dsLedger As New DataSet()
+        ' Each key is the text at positions 11 to 20 of bsi_key minus bsi_unique_key*100000000000,
+        ' plus '.' and bsi_unique_key. Income and Expenses groups are joined on that derived key,
+        ' other groups on bsi_group_key; rows with bsi_unique_key 10 are left out.
+        strQueryValue = "select substring(cast(a.bsi_key-(a.bsi_unique_key*100000000000) As char(20)),11,10) as groupkey ,b.groupname," & _
+                        "substring(cast(a.bsi_key-(a.bsi_unique_key*100000000000) As char(20)),11,10)+'.'+ convert(Varchar(50),a.bsi_name)As name" & _
+                        ",substring(cast(bsi_key-(bsi_unique_key*100000000000) As char(20)),11,10)+'.'+cast(bsi_unique_key as integer) as bsikey  from bs_is_a_c as a inner join bs_is as b on (a.bsi_group_key = b.bsikey)  and b.groupname not in('Income','Expenses') where (not a.bsi_key like '%') and a.bsi_unique_key <> 10  union all select substring(cast(a.bsi_key-(a.bsi_unique_key*100000000000) As char(20)),11,10) as groupkey ,b.groupname,convert(Varchar(100),cast((substring(cast(a.bsi_key-(a.bsi_unique_key*100000000000) As char(20)),11,10)+'.'+ convert(Varchar(50),a.bsi_name)) as Varchar(50))+cast(space(20) as Varchar(20))+substring(cast(a.bsi_key-(a.bsi_unique_key*100000000000) As char(20)),11,20)) As name ,substring(cast(bsi_key-(bsi_unique_key*100000000000) As char(20)),11,10)+'.'+cast(a.bsi_unique_key as integer) as bsikey  from bs_is as b inner join bs_is_a_c as a on  substring(cast(b.bsikey-(b.unique_key*100000000000) As char(20)),11,10)+'.'+cast(b.unique_key as integer)=substring(cast(a.bsi_group_key-(a.bsi_unique_key*100000000000) As char(20)),11,10)+'.'+cast(a.bsi_unique_key as integer)  where groupname in('Income','Expenses') and a.bsi_unique_key <> 10  order by cast(bsikey as decimal(20,10))"
+        dsLedger = Commonfunctions.SelectDataInDataSet(strQueryValue)
+        ' Tables(0) is read without a check, so the call must return at least one table even when
+        ' it has no rows.
+        If dsLedger.Tables(0).Rows.Count > 0 Then
+            dtLedger = dsLedger.Tables(0)
+        End If
+
+        CboLedger.Items.Clear()
+        'Check the chapter value in the dataset i.e. dsLedger and populate the name accordingly
+        'Iterate the row of the table
+        For Each dRow As DataRow In dsLedger.Tables(0).Rows
+            'Check the chapter
+            If CBool(dRow("bsikey") = 11.1) Then
+                CboLedger.Properties.Items.Add(New BELMEVEL.UI.Controls.AcKeyTextPair(CStr(dRow("bsikey")), CStr(dRow("name")), ChartOfAcctsChapterCode.Suspense))
+            ElseIf CBool(dRow("bsikey") = 11.13) Then
+                CboLedger.Properties.Items.Add(New BELMEVEL.UI.Controls.AcKeyTextPair(CStr(dRow("bsikey")), CStr(dRow("name")), ChartOfAcctsChapterCode.Miscellaneous))
+            ElseIf CBool(dRow("bsikey") = 13.1) Then
+                CboLedger.Properties.Items.Add(New BELMEVEL.UI.Controls.AcKeyTextPair(CStr(dRow("bsikey")), CStr(dRow("name")), ChartOfAcctsChapterCode.Reserve))
+            ElseIf CBool(dRow("bsikey") = 13.11) Then
+                CboLedger.Properties.Items.Add(New BELMEVEL.UI.Controls.AcKeyTextPair(CStr(dRow("bsikey")), CStr(dRow("name")), ChartOfAcctsChapterCode.Designated))
+            Else
+                CboLedger.Properties.Items.Add(New BELMEVEL.UI.Controls.AcKeyTextPair(CStr(dRow("bsikey")), CStr(dRow("name")), ChartOfAcctsChapterCode.Regular))
+            End If
+        Next
+        ' The first row in bsikey order becomes the default ledger.
+        If CboLedger.Properties.Items.Count > 0 Then
+            CboLedger.SelectedIndex = 0
+        End If
+    End Sub
+
+    Private Sub FillTransactionCombo()
+        cboTransactions.Items.Clear()
+        cboTransactions.Properties.Items.Add("Include")
+        cboTransactions.Properties.Items.Add("Exclude")
+        cboTransactions.SelectedIndex = 0
+    End Sub
+    Private Sub Label2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Call FillTransactionCombo()
+    End Sub
+
+    ''' <summary>
+    ''' Only the first ledger allows narration and reconciliation choices; UpdateReportParameters
+    ''' depends on this Enabled state.
+    ''' </summary>
+    Private Sub CboLedger_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CboLedger.SelectedIndexChanged
+        If Me.CboLedger.SelectedIndex = 0 Then
+            Me.ChkReconcilie.Enabled = True
+            Me.ChkNarration.Enabled = True
+        Else
+            Me.ChkReconcilie.Enabled = False
+            Me.ChkNarration.Enabled = False
+        End If
+
+    End Sub
+End Class

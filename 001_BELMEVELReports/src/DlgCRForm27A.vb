@@ -1,0 +1,3 @@
+Partial Class DlgCRForm27A
+
+End Class

@@ -1,0 +1,110 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class DlgCRLedgerPaymentPerformance
+        Inherits BELMEVEL.Reports.BaseDlgReportCustomize
+
+        'UserControl overrides dispose to clean up the component list.
+        <System.Diagnostics.DebuggerNonUserCode()> _
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing Then
+                If Not (components Is Nothing) Then
+                    components.Dispose()
+                End If
+            End If
+            MyBase.Dispose(disposing)
+        End Sub
+
+        'Required by the Windows Form Designer
+        Private components As System.ComponentModel.IContainer
+
+        Friend WithEvents TabControlExt2 As Syncfusion.Windows.Forms.Tools.TabControlAdv
+        Friend WithEvents TabPageExt1 As Syncfusion.Windows.Forms.Tools.TabPageAdv
+    Friend WithEvents CboLedgerName As BELMEVEL.UI.Controls.AutoCompleteCombo
+        Friend WithEvents Label4 As System.Windows.Forms.Label
+        Private WithEvents chkDetailed As Landevel.UI.XpCheckBox
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+    Me.components = New System.ComponentModel.Container
+    Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(DlgCRLedgerPaymentPerformance))
+    Me.TabControlExt2 = New Syncfusion.Windows.Forms.Tools.TabControlAdv
+    Me.TabPageExt1 = New Syncfusion.Windows.Forms.Tools.TabPageAdv
+    Me.chkDetailed = New Landevel.UI.XpCheckBox
+    Me.CboLedgerName = New BELMEVEL.UI.Controls.AutoCompleteCombo
+    Me.Label4 = New System.Windows.Forms.Label
+    Me.TabControlExt2.SuspendLayout()
+    Me.TabPageExt1.SuspendLayout()
+    Me.SuspendLayout()
+    '
+    'TabControlExt2
+    '
+    Me.TabControlExt2.AccessibleDescription = Nothing
+    Me.TabControlExt2.AccessibleName = Nothing
+    Me.TabControlExt2.BackImage = Nothing
+    Me.TabControlExt2.Controls.Add(Me.TabPageExt1)
+    Me.TabControlExt2.ShowSeparator = True
+    Me.TabControlExt2.Size = New System.Drawing.Size(400, 88)
+    '
+    'TabPageExt1
+    '
+    Me.TabPageExt1.AccessibleDescription = Nothing
+    Me.TabPageExt1.AccessibleName = Nothing
+    Me.TabPageExt1.Controls.Add(Me.chkDetailed)
+    Me.TabPageExt1.Controls.Add(Me.CboLedgerName)
+    Me.TabPageExt1.Controls.Add(Me.Label4)
+    Me.TabPageExt1.Image = Nothing
+    Me.TabPageExt1.ImageSize = New System.Drawing.Size(16, 16)
+    Me.TabPageExt1.Location = New System.Drawing.Point(1, 22)
+    Me.TabPageExt1.Name = "TabPageExt1"
+    Me.TabPageExt1.ShowCloseButton = True
+    Me.TabPageExt1.ShowToolTip = True
+    Me.TabPageExt1.Size = New System.Drawing.Size(398, 65)
+    '
+    'chkDetailed
+    '
+    Me.chkDetailed.BackColor = System.Drawing.Color.Transparent
+    Me.chkDetailed.Bg1 = System.Drawing.Color.LightGoldenrodYellow
+    Me.chkDetailed.Bg2 = System.Drawing.Color.LightGoldenrodYellow
+    Me.chkDetailed.Checked = True
+    Me.chkDetailed.CheckState = System.Windows.Forms.CheckState.Checked
+    Me.chkDetailed.CornerRadius = 7
+    Me.chkDetailed.Location = New System.Drawing.Point(107, 35)
+    Me.chkDetailed.Name = "chkDetailed"
+    Me.chkDetailed.Shadow = True
+    Me.chkDetailed.Size = New System.Drawing.Size(143, 18)
+    Me.chkDetailed.TabIndex = 152
+    Me.chkDetailed.Text = "Detailed"
+    Me.chkDetailed.UseVisualStyleBackColor = False
+    '
+    'CboLedgerName
+    '
+    Me.CboLedgerName.Enabled = False
+    Me.CboLedgerName.Location = New System.Drawing.Point(107, 10)
+    Me.CboLedgerName.Name = "CboLedgerName"
+    Me.CboLedgerName.Size = New System.Drawing.Size(227, 21)
+    Me.CboLedgerName.TabIndex = 7
+    '
+    'Label4
+    '
+    Me.Label4.Location = New System.Drawing.Point(8, 12)
+    Me.Label4.Name = "Label4"
+    Me.Label4.Size = New System.Drawing.Size(92, 19)
+    Me.Label4.TabIndex = 8
+    Me.Label4.Text = "Ledger Name"
+    '
+    'DlgCRLedgerPaymentPerformance
+    '
+    Me.AccessibleName = Nothing
+    Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+    Me.Controls.Add(Me.TabControlExt2)
+    Me.Icon = Nothing
+    Me.Name = "DlgCRLedgerPaymentPerformance"
+    Me.Size = New System.Drawing.Size(400, 118)
+    Me.Controls.SetChildIndex(Me.TabControlExt2, 0)
+    Me.TabControlExt2.ResumeLayout(False)
+    Me.TabPageExt1.ResumeLayout(False)
+    Me.ResumeLayout(False)
+
+  End Sub
+End Class

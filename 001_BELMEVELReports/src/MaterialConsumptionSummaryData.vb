@@ -1,0 +1,103 @@
+Imports System.Data.SqlTypes
+Imports BELMEVEL.Reports.Collection
+Imports BELMEVEL.Reports.Collection.MaterialConsumptionSummary
+
+''' <summary>
+''' Report data for the material consumption summary. GetData builds the output, then returns
+''' what ParentOnly gives.
+''' </summary>
+<Serializable()> _
+Public Class MaterialConsumptionSummaryData : Implements IReportData
+    Private ColumnID As String
+    Private DisplayOptions As ParamMaterialConsumptionSummary
+    Private sCentreID As String
+    Private dtGodowns As DataTable
+
+    Private Function Multicurrency(ByVal Multipler As Decimal)
+        ' ****  Not Required
+    End Function
+
+    Public Function GetData() As Object Implements IReportData.GetData
+        Dim sSQL As String
+        ' The bare Throw rethrows with the original stack. ParentOnly is never reached after a
+        ' failure.
+        Try
+            'Create Output Table
+            GenerateData()
+
+        Catch
+            Throw
+        End Try
+
+        'All done
+        GetData = ParentOnly()
+    End Function
+
+    Public Property Options() As Object Implements IReportData.Options
+        Get
+            Return DisplayOptions
+        End Get
+        Set(ByVal Value As Object)
+            DisplayOptions = Value
+        End Set
+    End Property
+
+    Private Function GetChildRows(ByVal parentID As Integer) As RowCollection
+        Dim rows As RowCollection
+    End Function
+
+    Private Sub GenerateData()
+        Dim iCostCentreID As Integer
+        Dim iCurrentCostCentreId As Integer
+        Dim sSQL As String
+        Dim sSQLHead As String
+        Dim Head As BELMEVEL.Reports.Collection.MaterialConsumptionSummary.Head
+        Dim datStartingDate As Date
+        Dim clo As ColumnGroupCollection
+        Dim col As ColumnGroup
+        Dim rows As RowCollection
+        Dim row As Row
+        Dim cols As ColGroupCollection
+        Dim newCol As ColumnGroup
+        Dim col1 As ColumnGroupCollection
+
+    End Sub
+
+    ''' <summary>
+    ''' StockDetails takes quantity, amount and rate in that order.
+    ''' </summary>
+    Private Function GetClosingStockValueStockSummary(ByVal iGodownID As Integer) As StockDetails
+
+        Dim dQuantity As Decimal
+        Dim dAmount As Decimal
+        Dim dRate As Decimal
+
+        Try
+            Return New StockDetails(dQuantity, dAmount, dRate)
+        Catch
+            Throw
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' The ByRef overload works on column groups. The ByVal overload below takes a row tree and
+    ''' starts only at the parent rows.
+    ''' </summary>
+    Private Sub SetColGroupID(ByRef cols As ColGroupCollection)
+        Dim col As ColGroup
+        Dim count As Integer
+
+        'Counter at level one
+    End Sub
+
+    'Sets the unique ID on the tree - This is called by the build row function so starts only at parent
+    'Each node needs to know its parent
+
+    Private Sub SetColGroupID(ByVal rows As RowCollection)
+        Dim row As Row
+        Dim count As Integer
+        Dim tempIDString As String
+
+    End Sub
+
+End Class

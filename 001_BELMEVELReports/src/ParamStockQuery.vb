@@ -1,0 +1,50 @@
+''' <summary>
+''' Marked Serializable, so any field added to this class must itself be serializable or serializing
+''' an instance will fail.
+''' </summary>
+<Serializable()> Public Class ParamStockQuery
+	Inherits ReportOptionsBase
+	Implements IParamStockQuery
+	Private mStockItemID As Integer
+	Private mStockItemName As String
+	Private mIsRelatedItemsOfSameGroup As Boolean
+	Private mShowRemarks As Boolean
+
+	Public Property StockItemID() As Integer Implements IParamStockQuery.StockItemID
+		Get
+		End Get
+        Set(ByVal Value As Integer)
+        End Set
+    End Property
+
+	Public Property StockItemName() As String Implements IParamStockQuery.StockItemName
+		Get
+		End Get
+        Set(ByVal Value As String)
+        End Set
+    End Property
+
+	Public Property IsRelatedItemsOfSameGroup() As Boolean Implements IParamStockQuery.IsRelatedItemsOfSameGroup
+		Get
+		End Get
+        Set(ByVal Value As Boolean)
+        End Set
+	End Property
+
+	Public Property ShowRemarks() As Boolean Implements IParamStockQuery.ShowRemarks
+		Get
+		End Get
+        Set(ByVal Value As Boolean)
+        End Set
+	End Property
+
+	Public Sub New()
+	End Sub
+
+	''' <summary>
+	''' Overrides the base Reset, so callers that reset through ReportOptionsBase reach this
+	''' version.
+	''' </summary>
+	Public Overrides Sub Reset()
+	End Sub
+End Class

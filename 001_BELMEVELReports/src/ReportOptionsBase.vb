@@ -1,0 +1,117 @@
+Imports BELMEVEL
+
+''' <summary>
+''' Marked serializable, so any field added to this class must itself be serializable.
+''' </summary>
+<Serializable()> _
+Public Class ReportOptionsBase
+	Inherits CompareObject
+	Implements BELMEVEL.IDisplayOptions
+
+	Private mStartDate As DateTime
+	Private mEndDate As DateTime
+	Private mTitle As String
+	Private mScaleFactor As Decimal
+	Private mCompanyKey As Integer
+	Private mAppearanceOfNames As eAppearanceOfNames
+	Private mCurrencySymbol As String
+	Private mCurrencyExchangeRate As Decimal
+
+	Public Sub New()
+	End Sub
+
+	Public Property CurrencySymbol() As String
+		Get
+			Return mCurrencySymbol
+		End Get
+		Set(ByVal Value As String)
+			mCurrencySymbol = Value
+		End Set
+	End Property
+
+	Public Property CurrencyExchangeRate() As Decimal
+		Get
+			Return mCurrencyExchangeRate
+		End Get
+		Set(ByVal Value As Decimal)
+			mCurrencyExchangeRate = Value
+		End Set
+	End Property
+
+	Public Property StartDate() As DateTime Implements BELMEVEL.IDisplayOptions.StartDate
+		Get
+			Return Me.mStartDate
+		End Get
+		Set(ByVal Value As DateTime)
+			Me.mStartDate = Value
+		End Set
+	End Property
+
+	Public Property EndDate() As DateTime Implements BELMEVEL.IDisplayOptions.EndDate
+		Get
+			Return Me.mEndDate
+		End Get
+		Set(ByVal Value As DateTime)
+			Me.mEndDate = Value
+		End Set
+	End Property
+
+	Public Property Title() As String Implements BELMEVEL.IDisplayOptions.Title
+		Get
+			Return Me.mTitle
+		End Get
+		Set(ByVal Value As String)
+			Me.mTitle = Value
+		End Set
+	End Property
+
+	Public Property ScaleFactor() As Decimal Implements BELMEVEL.IDisplayOptions.ScaleFactor
+		Get
+			' The stored value works as a key, not as the factor returned. It is truncated to
+			' Int32, located in ScaleFactorArray, and the ScaleFactorList entry at that index
+			' is returned. Values outside the Int32 range throw OverflowException.
+			Return (CDec(ScaleFactorList(ScaleFactorArray.IndexOf(Decimal.ToInt32(Me.mScaleFactor))))) ' Default Scale Factor
+		End Get
+		Set(ByVal Value As Decimal)
+			Me.mScaleFactor = Value
+		End Set
+	End Property
+
+	Public Property CompanyKey() As Integer Implements BELMEVEL.IDisplayOptions.CompanyKey
+		Get
+			Return Me.mCompanyKey
+		End Get
+		Set(ByVal Value As Integer)
+			Me.mCompanyKey = Value
+		End Set
+	End Property
+
+	Public Property AppearanceOfNames() As eAppearanceOfNames Implements BELMEVEL.IDisplayOptions.AppearanceOfNames
+		Get
+			Return Me.mAppearanceOfNames
+		End Get
+		Set(ByVal Value As eAppearanceOfNames)
+			Me.mAppearanceOfNames = Value
+		End Set
+	End Property
+
+	''' <summary>
+	''' Does nothing at this level; any reset behaviour comes from overrides.
+	''' </summary>
+	Public Overridable Sub Reset()
+	End Sub
+
+	''' <summary>
+	''' Reads the same field as CurrencySymbol.
+	''' </summary>
+	Public Function x() As String Implements IDisplayOptions.x
+		Return Me.mCurrencySymbol
+	End Function
+
+	''' <summary>
+	''' Writes the same field as CurrencySymbol.
+	''' </summary>
+	Public Sub x(ByVal value As String) Implements IDisplayOptions.x
+		Me.mCurrencySymbol = value
+	End Sub
+End Class

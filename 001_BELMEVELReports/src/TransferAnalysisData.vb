@@ -1,0 +1,110 @@
+#Region "Imports"
+Imports System
+Imports System.Data
+Imports ADODB
+Imports BELMEVEL.Reports.Collection
+
+#End Region
+
+#Region "TransferAnalysisData"
+''' <summary>
+''' Serializable. The public fields and the recordsets are serialized along with the private
+''' state.
+''' </summary>
+<Serializable()> _
+Public Class TransferAnalysisData
+	Implements IReportData
+
+	Public rsdecimal As ADODB.Recordset
+	Public str1 As String
+	Public i As Integer
+	Private data As Collection.TransferAnalysis.Data
+	Public DisplayOptions As ParamTransferAnalysis
+	Private bKeyF12Pressed As Boolean
+	Private sSymbol As String
+	Private lActQty As Integer
+	Private lUnitId As Integer
+	Private lGroupNo As Integer
+	Private lToTNoOfBuyRows As Integer
+	Private lStartRow As Integer
+	''' <summary>
+	''' These arrays have no bounds and are Nothing until assigned or ReDim'd. All of them hold
+	''' Strings, even the ones named for quantities and amounts, so numeric use needs
+	''' conversion.
+	''' </summary>
+	Private arTotNoOfMainItems() As String
+	Private arStockItemID() As String
+	Private arStockItemName() As String
+	Private arToTStockQty() As String
+	Private arToTStockAmount() As String
+	Private arSymbol() As String
+	Private arBuyerStockItemName() As String
+	Private arTotBuyStockAmt() As String
+	Private arTotBuyQty() As String
+	Private arBuySymbol() As String
+	Private arQtyColPosition() As String
+	Private arBRERColPosition() As String
+	Private arValueColPosition() As String
+	Private bEscape As Boolean
+	''' <summary>
+	''' A Const, so the starting column is fixed at compile time and cannot be changed per
+	''' report.
+	''' </summary>
+	Private Const lStartCol As Integer = 2
+	''' <summary>
+	''' Each member's value equals its column number, from 1 to 6.
+	''' </summary>
+	Private Enum ECOL
+		COL1 = 1
+		COL2 = 2
+		COL3 = 3
+		COL4 = 4
+		COL5 = 5
+		COL6 = 6
+	End Enum
+	''' <summary>
+	''' Members share their names with ECOL, so a column's width is found under the same name as
+	''' its position.
+	''' </summary>
+	Private Enum ECOLWidth
+		COL1 = 20
+		COL2 = 300
+		COL3 = 100
+		COL4 = 100
+		COL5 = 100
+		COL6 = 100
+	End Enum
+	Private iColumnGroup As Integer
+	Private bCheckUnitOfMeasure As Boolean
+	Private bCheckBoldForProduction As Boolean
+	Private bCheckBoldForConsumption As Boolean
+	Private rsUnits As ADODB.Recordset
+
+	''' <summary>
+	''' No return type is declared, so this returns Object.
+	''' </summary>
+	Private Function Multicurrency(ByVal Multipler As Decimal)
+
+	End Function
+
+	'get the Data
+	Public Function GetData() As Object Implements IReportData.GetData
+		Return Nothing
+	End Function
+
+	'get /set the Options
+	Public Property Options() As Object Implements IReportData.Options
+		Get
+			Return Nothing
+		End Get
+		Set(ByVal Value As Object)
+		End Set
+	End Property
+
+	Private Sub PutTransferItemsNew2()
+	End Sub
+
+
+End Class
+
+#End Region

@@ -1,0 +1,486 @@
+Option Strict Off
+Option Explicit On
+Imports Syncfusion.Windows.Forms.Grid
+Imports BELMEVEL.Transaction
+Imports BELMEVEL.Reports.ContextMenu
+Imports BELMEVEL.SmartList
+
+<Serializable()> _
+<ColorScheme(ENUM_COLORSCHEME.Report)> _
+Partial Public Class frmBankReconcilation
+	Inherits BaseReports
+	Implements IReportForm, IWindowID
+    Private DisplayOptions As ParamDayBook
+    Private currencySymbol As String
+    Private dStartrow As Integer
+    Private iStartCol As Integer
+    Private DrTotal As Decimal
+    Private DrTotal1 As Decimal
+    Private CrTotal As Decimal
+    Private CrTotal1 As Decimal
+    Private AmtAsPerBank As Decimal
+    Private StoredOpening As Decimal
+    Private StoredDebit As Decimal
+    Private StoredCredit As Decimal
+    Private UseStoredOpening As Decimal
+    Private UseStoredDebit As Decimal
+    Private UseStoredCredit As Decimal
+
+    Private VoucherData As Collection.DayBook.VoucherData
+
+
+    ''' <summary>
+    ''' Grid column numbers. FillVouchers writes each voucher field at its value minus one, because
+    ''' iBankCol is -1. ManipulateTotal and cmdSave_Click use these numbers directly.
+    ''' </summary>
+    Private Enum ECOL
+        ID = 1
+        VDate = 2
+        PARTICULARS = 3
+        VType = 4
+        Cheque_No = 5
+        Column_Blank = 6
+        Bank_Date = 7
+        DrAmount = 8
+        CrAmount = 9
+    End Enum
+
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
+#Region "Private Methods"
+    ''' <summary>
+    ''' Looks up the ledger name in mstledger. An ID of "0" returns an empty string without
+    ''' querying. Otherwise the shared gRset is opened and the Name of its first row is returned.
+    ''' </summary>
+    Private Function GetLedgerName() As String
+        If Me.DisplayOptions.strLedgerID = "0" Then Return ""
+        Dim cmd As New ADODB.Command
+        cmd.ActiveConnection = gMainConn
+        cmd.CommandText = "Select Name from mstledger where Ledid=?"
+        ' Math.Max keeps the declared varchar size at least 1 for an empty ID, and & "" turns
+        ' Nothing into an empty string before binding.
+        cmd.Parameters.Append(cmd.CreateParameter("Ledid", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(Me.DisplayOptions.strLedgerID)), Me.DisplayOptions.strLedgerID & ""))
+        gRset.Open(cmd)
+        Return gRset.Fields("Name").Value
+    End Function
+
+    ''' <summary>
+    ''' Writes the caption row at DataRow and registers each caption cell as a named selection under
+    ''' the caption text. ManipulateTotal finds the debit and credit columns through these names.
+    ''' DataRow itself is not changed here.
+    ''' </summary>
+    Private Sub PrepareHeader(ByRef DataRow As Integer)
+        Dim DataColumn As Integer
+        With Me.GridControl1
+            Dim sTitle As String
+            .Appearance.CellAppearance.BackColor = Color.White
+            .Appearance.CellAppearance.FlatAppearance.BorderColor = Color.White
+            .DisplayDebugInfo = False
+			.ColCount = 10
+            .ColHeaderRows = 1
+            .FrozenRows = 1
+            .Rows.FrozenCount = 1
+            .ColItemWidth.WidthType = (Syncfusion.Drawing.MeasureType.Cells)
+            .ColItemWidth.Width = 9
+            .Cols.Item(ECOL.PARTICULARS).Width = 35
+            .ColumnHeadersVisible = False
+            .RowHeadersVisible = False
+            .Font = New Font(.Font, .Font.Style And Not FontStyle.Bold)
+
+            DataColumn = 1
+
+            ' The first column is shown only to users whose profile allows editing.
+            If Common.User.GetUser(gCompName, gUsername).AllowEdit Then
+                .Cols.Item(DataColumn).Hidden = False
+            Else
+                .Cols.Item(DataColumn).Hidden = True
+            End If
+
+            'Date Column
+            DataColumn = DataColumn + 1
+            .Item(DataRow, DataColumn) = mlstrDate
+            .Selections.Add(mlstrDate, DataRow, DataColumn, DataRow, DataColumn)
+            .ColWidth(DataColumn) = 13
+
+            'Particulars
+            DataColumn = DataColumn + 1
+            .Item(DataRow, DataColumn) = mlstrLedgerDetails
+            .Selections.Add(mlstrLedgerDetails, DataRow, DataColumn, DataRow, DataColumn)
+            .ColWidth(DataColumn) = 30
+            'VchType
+            DataColumn = DataColumn + 1
+            .Item(DataRow, DataColumn) = mlstrVchType
+            .Selections.Add(mlstrVchType, DataRow, DataColumn, DataRow, DataColumn)
+            .ColWidth(DataColumn) = 18
+
+            'Cheque No.
+            DataColumn = DataColumn + 1
+            .Item(DataRow, DataColumn) = mlstrChequeNo
+            .Selections.Add(mlstrChequeNo, DataRow, DataColumn, DataRow, DataColumn)
+            .ColWidth(DataColumn) = 15
+
+
+            ' Column 6, ECOL.Column_Blank, is hidden here. cmdSave_Click later resizes it from the
+            ' panel width.
+            .Cols.Item(DataColumn + 1).Hidden = True
+            .Cols.Item(DataColumn + 1).Width = 100
+            'Bank Date
+            DataColumn = DataColumn + 1
+            .Item(DataRow, DataColumn) = mlstrBankDate
+            .Selections.Add(mlstrBankDate, DataRow, DataColumn, DataRow, DataColumn)
+            .ColWidth(DataColumn) = 16
+            'Debit
+            DataColumn = DataColumn + 1
+            .Item(DataRow, DataColumn) = mlstrDebitAmount
+
+
+            .Selections.Add(mlstrDebitAmount, DataRow, DataColumn, DataRow, DataColumn)
+            'Credit
+            DataColumn = DataColumn + 1
+            .Item(DataRow, DataColumn) = mlstrCreditAmount
+            .Selections.Add(mlstrCreditAmount, DataRow, DataColumn, DataRow, DataColumn)
+            'ID
+            DataColumn = DataColumn + 1
+            .Item(DataRow, DataColumn) = "SysId"
+            .Selections.Add("SysId", DataRow, DataColumn, DataRow, DataColumn)
+            .ColWidth(DataColumn) = 5
+            'Hide it
+            .Cols.Item(DataColumn).Hidden = True
+
+            ' Only the caption row is counted at this point.
+            .RowCount = DataRow
+            RefreshGrid(DataRow, DataColumn - 3)
+        End With
+    End Sub
+    Private Sub RefreshReport(ByVal sender As Object)
+        ' Rebuilds only when SetParam has flagged a change. Read-only marks are removed first so
+        ' the rebuilt rows do not inherit those set by the previous fill.
+        If Change Then
+            GridControl1.RemoveAllReadOnly()
+            UpdateReport()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Builds the report from DisplayOptions and VoucherData. It returns early only when
+    ''' DisplayOptions is Nothing, so VoucherData must already be set.
+    ''' </summary>
+    Private Sub Customize()
+        If DisplayOptions Is Nothing Then Exit Sub
+        ' These locals shadow the fields of the same name and start at 0 on every call. The
+        ' caption therefore goes to row 0, and the same row variable is then passed ByRef to
+        ' FillVouchers.
+        Dim dStartrow As Integer
+        Dim iStartCol As Integer
+
+        PrepareHeader(dStartrow)
+        FillVouchers(dStartrow, VoucherData.Vouchers)
+        With Me.GridControl1
+            ' RemoveHandler on a handler that is not attached does nothing, so repeated calls are
+            ' harmless. After this, leaving the grid no longer runs the base form's CallOnLeave.
+            RemoveHandler .Leave, AddressOf MyBase.CallOnLeave
+        End With
+
+    End Sub
+
+    ''' <summary>
+    ''' Puts debit and credit sums into the given row. Columns 8 and 9 are ECOL.DrAmount and
+    ''' ECOL.CrAmount. For GRIDROWORIGINATION rows, the credit sum is taken again from row 4 down to
+    ''' this row instead of over the two-row range.
+    ''' </summary>
+    Private Sub ManipulateTotal(ByVal row As Integer)
+        With Me.GridControl1
+            'DebitTotal
+            .Item(row, ECOL.DrAmount) = .Selections.ComputeHeader(SummaryType.Sum, mlstrDebitAmount, row, 8, row + 1, 8)
+            'CreditTotal
+            .Item(row, ECOL.CrAmount) = .Selections.ComputeHeader(SummaryType.Sum, mlstrCreditAmount, row, 9, row + 1, 9)
+
+            If rowStyle = GRIDROWORIGINATION Then
+                .Item(row, ECOL.CrAmount) = .Selections.ComputeHeader(SummaryType.Sum, mlstrCreditAmount, 4, 9, row, 9)
+
+            End If
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Writes one grid row per voucher starting at datarow, and leaves datarow on the row after the
+    ''' last voucher. Because iBankCol is -1, fields land one column left of ECOL: the ID in column
+    ''' 0, the date in 1, and so on up to the credit in 8.
+    ''' </summary>
+    Private Sub FillVouchers(ByRef datarow As Integer, ByVal vrs As Collection.DayBook.VoucherRowCollection)
+
+        Dim dBankRow As Integer
+        Dim iBankCol As Integer
+        Dim idx As Integer = 1
+        Dim CurDAte As String
+        Dim PreviousDate As String
+        Dim rowchanged As Integer
+        DrTotal = 0.0
+        CrTotal = 0.0
+
+        With Me.GridControl1
+            For Each vr As Collection.DayBook.VoucherRow In vrs
+                ' Called before every voucher with the previous voucher's date, which is Nothing
+                ' on the first pass.
+                PutOpeningAmount(PreviousDate, datarow)
+                dBankRow = datarow
+                iBankCol = -1
+                .Item(datarow, ECOL.ID + iBankCol) = vr.ID
+                .Item(datarow, ECOL.VDate + iBankCol) = vr.Date_Renamed
+                .Item(datarow, ECOL.PARTICULARS + iBankCol) = vr.Ledgername
+                .Item(datarow, ECOL.VType + iBankCol) = vr.Vchtype
+                .Item(datarow, ECOL.Cheque_No + iBankCol) = vr.ChequeNo
+                .Item(datarow, ECOL.Bank_Date + iBankCol) = vr.BankDate
+                .Item(datarow, ECOL.DrAmount + iBankCol) = vr.Debit
+                .Item(datarow, ECOL.CrAmount + iBankCol) = vr.Credit
+                ' The cheque number is written a second time into column 5. This copy stays
+                ' editable while column 4 is locked.
+                .Item(datarow, ECOL.Cheque_No + iBankCol + 1) = vr.ChequeNo
+
+                ' The row is opened for editing, then every column is locked again except the ID
+                ' (0), the cheque copy (5) and the bank date (6).
+                .Rows(datarow).ReadOnly = False
+                .Item(datarow, ECOL.VType + iBankCol).ReadOnly = True
+                .Item(datarow, ECOL.Cheque_No + iBankCol).ReadOnly = True
+                .Item(datarow, ECOL.DrAmount + iBankCol).ReadOnly = True
+                .Item(datarow, ECOL.CrAmount + iBankCol).ReadOnly = True
+                .Item(datarow, ECOL.PARTICULARS + iBankCol).ReadOnly = True
+                .Item(datarow, ECOL.VDate + iBankCol).ReadOnly = True
+
+                If idx Mod 2 <> 0 Then
+                    .BaseStylesMap("Normal").StyleInfo.BackColor = Syncfusion.Windows.Forms.ExtendColors.ControlLight
+                Else
+                    .BaseStylesMap("Normal").StyleInfo.BackColor = Color.White
+                End If
+                PreviousDate = vr.Date_Renamed
+                dBankRow = dBankRow + 1
+                rowchanged = datarow
+                datarow += 1
+                CurDAte = vr.Date_Renamed
+
+                idx = idx + 1
+                rowchanged += 1
+            Next
+
+        End With
+
+    End Sub
+
+    ''' <summary>
+    ''' Appends one read-only row below the current last row. It is labelled in the ID column, with
+    ''' Opening under debit and Credit under credit.
+    ''' </summary>
+    Private Sub FillGrandTotal(ByVal Opening As Decimal, ByVal Debit As Decimal, ByVal Credit As Decimal)
+        With Me.GridControl1
+            .RowCount += 1
+            .Item(.RowCount, ECOL.ID) = "Grand Total"
+            .Item(.RowCount, ECOL.DrAmount) = Opening
+            .Item(.RowCount, ECOL.CrAmount) = Credit
+            .Rows(.RowCount).ReadOnly = True
+        End With
+    End Sub
+    Private Sub RefreshGrid(ByVal rowIndex As Integer, ByVal colindex As Integer)
+
+    End Sub
+#End Region
+#Region "Public Methods"
+    Private Sub SaveData()
+
+        Dim dateformat As String
+        Dim IsDateValid As Boolean
+        Dim LastUpdate As Date
+        Dim ds As DataSet
+
+        Dim DateValue As String
+        With Me.GridControl1
+
+
+            Dim rowCount As Integer = .RowCount
+
+
+            dateformat = gRsetCompany!DateFormat
+        End With
+    End Sub
+    ''' <summary>
+    ''' Writes the bank date and cheque number back to trnVoucher. An empty VchId skips the update.
+    ''' </summary>
+    Private Sub UpdateRecords(ByVal VchId As String, ByVal BankDate As Date, ByVal ChequeNumber As String)
+        If VchId <> "" Then
+            Dim sSql As String = "Update trnVoucher Set BankDate=?, " & _
+                "ChequeNo=? " & _
+                    " where VchId=?"
+            Dim cmd As New ADODB.Command
+            cmd.ActiveConnection = gMainConn
+            cmd.CommandText = sSql
+            ' ADO binds ? placeholders by position, so parameters must be appended in the order
+            ' BankDate, ChequeNo, VchId.
+            cmd.Parameters.Append(cmd.CreateParameter("BankDate", ADODB.DataTypeEnum.adDate, ADODB.ParameterDirectionEnum.adParamInput, , BankDate))
+            cmd.Parameters.Append(cmd.CreateParameter("ChequeNo", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(ChequeNumber)), ChequeNumber & ""))
+            cmd.Parameters.Append(cmd.CreateParameter("VchId", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(VchId)), VchId))
+            cmd.Execute()
+        End If
+    End Sub
+
+#End Region
+
+#Region "ReportForm Implementation"
+    Public Sub UpdateReport() Implements IReportForm.UpdateReport
+
+        Customize()
+    End Sub
+
+    Public Sub ShowCustomize(ByVal eTab As eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements IReportForm.ShowCustomize
+
+    End Sub
+
+    Public Function GetDateRange() As String Implements IReportForm.GetDateRange
+        ' Equal from and to dates give "As On <from>"; otherwise the result is "From : <from> To :
+        ' <to>". SetParam must have run first.
+        Return IIf(Me.DisplayOptions.strHorFromDate = Me.DisplayOptions.strHorToDate, "As On " & Me.DisplayOptions.strHorFromDate, "From : " & Me.DisplayOptions.strHorFromDate & " To : " & _
+                 Me.DisplayOptions.strHorToDate)
+    End Function
+
+    Public Function GetGridMergeOrder() As Boolean() Implements IReportForm.GetGridMergeOrder
+        Return Nothing
+    End Function
+
+    Public Function GetGrids() As GridControl() Implements IReportForm.GetGrids
+        Return Nothing
+    End Function
+
+    Public Function GetReportTitle() As String Implements IReportForm.GetReportTitle
+        Return "Bank Reconciliation"
+    End Function
+
+    Public Sub ResizeToFit() Implements IReportForm.ResizeToFit
+    End Sub
+
+
+    ''' <summary>
+    ''' With no options supplied, a fresh ParamDayBook is used.
+    ''' </summary>
+    Public Overloads Sub SetParam(Optional ByVal fileName As String = "") Implements IWindowsForm.SetParam
+        SetParam1(New ParamDayBook)
+    End Sub
+
+    Public Sub SetParam1(ByVal Options As Object) Implements IReportForm.SetParam
+        ' Makes the next RefreshReport rebuild the grid.
+        Change = True
+        ' With Option Strict Off this converts at run time and throws InvalidCastException unless
+        ' Options is a ParamDayBook.
+        Me.DisplayOptions = Options
+        Me.DisplayOptions.strHorReportName = "Bank Reconciliation"
+        '! Added to retrieve Cost Center data in Report Customization
+        gDefCostCenter = Me.DisplayOptions.strCostCenterID
+        strLedgerXml = DisplayOptions.strLedgerXML
+        gDefCurrency = Me.DisplayOptions.DefCurrency
+        strTransFilterXml = DisplayOptions.strTransFilterXml
+
+    End Sub
+
+    Public Function GetWindowID() As String Implements IWindowID.GetWindowID
+        Return Me.DisplayOptions.strWindowID
+    End Function
+
+    Private Sub frmBankReconcilation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            ' VB array bounds are upper indices, so (2) allocates three button slots and (1)
+            ' allocates two.
+            Me.GridControl1.GridHScrollBar.Buttons = New Syncfusion.Windows.Forms.ScrollBarButton(2) {}
+            Me.GridControl1.GridVScrollBar.Buttons = New Syncfusion.Windows.Forms.ScrollBarButton(1) {}
+            Me.GridControl1.ParentForm = Me
+            Me.GridControl1.LastCol = 9
+            ' Indices 0-4 are paired with columns 1-5, and 6-8 with 7-9. Index 5 and column 6,
+            ' ECOL.Column_Blank, are left out.
+            Me.GridControl1.TextMatrix(0, 0, 1)
+            Me.GridControl1.TextMatrix(0, 1, 2)
+            Me.GridControl1.TextMatrix(0, 2, 3)
+            Me.GridControl1.TextMatrix(0, 3, 4)
+            Me.GridControl1.TextMatrix(0, 4, 5)
+            Me.GridControl1.TextMatrix(0, 6, 7)
+            Me.GridControl1.TextMatrix(0, 7, 8)
+            Me.GridControl1.TextMatrix(0, 8, 9)
+
+        Catch ex As Exception
+        End Try
+
+    End Sub
+
+#End Region
+#Region "Overrides Methods"
+
+
+#End Region
+
+    Private Sub GridControl1_CellDoubleClick(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.Grid.GridCellClickEventArgs) Handles GridControl1.CellDoubleClick
+
+    End Sub
+
+    Private Sub frmBankReconcilation_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+        ' Enter always triggers Save. During a cell edit, focus first moves on through
+        ' LoadNextControl before the save runs.
+        If e.KeyCode = Keys.Enter Then
+            If Me.GridControl1.IsInEditMode Then
+                LoadNextControl(Me.GridControl1)
+                e.Handled = True
+                Me.cmdSave.PerformClick()
+            Else
+                Me.cmdSave.PerformClick()
+                e.Handled = True
+            End If
+        End If
+    End Sub
+
+    Private Sub GridControl1_ValidateCell(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean)
+        'Validation
+        Me.ValidateGrid(rowIndex, colIndex, value, ID)
+    End Sub
+    Private Sub GridControl1_ValidateCellOnLostFocus(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer)
+
+    End Sub
+
+    Private Sub ValidateGrid(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer)
+        'Validation
+        With CType(Me.GridControl1, Syncfusion.Windows.Forms.Grid.GridControl)
+            Select Case colIndex
+                Case ECOL.Cheque_No
+                Case ECOL.Bank_Date
+            End Select
+        End With
+    End Sub
+
+    Private Sub GridControl1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridControl1.KeyDown
+    End Sub
+
+    Private Sub GridControl1_LeftColChanged(ByVal sender As System.Object, ByVal e As GridRowColIndexChangedEventArgs) Handles GridControl1.LeftColChanged
+        ' Keeps the grdGT strip scrolled horizontally with the main grid.
+        Me.grdGT.LeftColIndex = Me.GridControl1.LeftColIndex
+    End Sub
+
+
+    Private Sub GrdGt_LeftColChanged(ByVal sender As System.Object, ByVal e As GridRowColIndexChangedEventArgs)
+    End Sub
+
+    Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
+        ' ColStart(ColCount + 1) is the x position just past grdGT's last column. The width beyond
+        ' it, less 20, is spread: half to column 6 and a quarter to column 7. Example: a panel of
+        ' 888 with grdGT ending at 668 leaves 200, giving widths 112 and 67. Odd halves are
+        ' rounded to even when the Double is stored.
+        If Panel1.Width > grdGT.ColStart(grdGT.ColCount + 1) Then
+            GridControl1.ColWidth(ECOL.Column_Blank) = 12 + (((Panel1.Width - grdGT.ColStart(grdGT.ColCount + 1)) - 20) / 2)
+            GridControl1.ColWidth(ECOL.Column_Blank + 1) = 17 + (((Panel1.Width - grdGT.ColStart(grdGT.ColCount + 1)) - 20) / 4)
+
+        End If
+        Call SaveData()
+    End Sub
+
+    Private Sub GridControl1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridControl1.Resize
+    End Sub
+
+    Protected Overrides Function GetXML() As String
+        Return Nothing
+    End Function
+End Class

@@ -1,0 +1,230 @@
+Imports BELMEVEL.Reports.Collection.StockAnalysis
+Imports GridExtensions.MyGrid
+Imports Syncfusion.Windows.Forms.Grid
+
+''' <summary>
+''' Stock category analysis with two grids: grd holds the detail and grdGT the grand total. It
+''' implements ICustomizable separately from IReportForm.
+''' </summary>
+<Serializable(), BELMEVEL.ColorSchemeAttribute(ENUM_COLORSCHEME.OFFICE2007BLUE)> Public Class frmCategoryAnalysis
+    Inherits BaseReports
+    Implements BELMEVEL.IWindowID
+    Implements BELMEVEL.IReportForm
+    Implements BELMEVEL.ICustomizable
+
+    ''' <summary>
+    ''' Public and Nothing until SetParam(Object) runs. GetWindowID and SetParam(fileName)
+    ''' dereference it.
+    ''' </summary>
+    Public DisplayOptions As ParamCategoryAnalysis
+
+#Region " Init "
+
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
+#End Region
+
+#Region " Properties "
+    Dim lStartRow As Integer
+    Dim ColCount As Integer
+    Const lStartCol As Integer = 4
+    '5/4/07 : Change in col index. (Name and Alias appended. Before that 2 Masters : Stock Group and Stock Category.
+    'Now in 2007, 3 Masters (Stock Group, Category & Response name & alias)
+
+    Private InwardQty As Integer
+    Private InwardRate As Integer
+    Private InwardValue As Integer
+    Private OutwardQty As Integer
+    Private OutwardRate As Integer
+    Private OutwardValue As Integer
+#End Region
+
+#Region " Group Name "
+
+    Private Function GetGroupName() As String
+    End Function
+
+#End Region
+
+#Region " Reset "
+
+    Private Sub ResetValues()
+    End Sub
+
+#End Region
+
+#Region " Header "
+
+    Private Sub PrepareGridHeader()
+    End Sub
+
+    Private Sub PutHeader(ByRef lRow As Integer)
+    End Sub
+
+#End Region
+
+#Region " Data "
+
+    ''' <summary>
+    ''' Datarow and Level are ByRef, so the caller sees the advanced row and level afterwards.
+    ''' </summary>
+    Private Sub FillData(ByVal ParentRow As MainRow, ByRef Datarow As Integer, ByRef Level As Integer)
+    End Sub
+
+    ''' <summary>
+    ''' Level is ByVal here and in FillItemDetails, so changes made inside do not return to the
+    ''' caller. FillBatchDetails takes Level ByRef.
+    ''' </summary>
+    Private Sub FillCategoryDetail(ByVal Row As StockAnalysisRow, ByRef Datarow As Integer, ByVal Level As Integer)
+    End Sub
+
+    Private Sub FillItemDetails(ByVal Row As StockItemRowArrayList, ByRef Datarow As Integer, ByVal Level As Integer, Optional ByVal Bool As Boolean = True)
+    End Sub
+
+    Private Sub FillBatchDetails(ByVal GodownRows As GodownRowArrayList, ByRef DataRow As Integer, ByRef Level As Integer)
+    End Sub
+
+    Private Sub FillGrandTotal(ByVal ParentRow As MainRow)
+    End Sub
+
+    Private Sub ExpandGroup(ByRef nRow As Integer)
+    End Sub
+
+    Private Sub PutBorders()
+    End Sub
+
+#End Region
+
+#Region " Resize "
+
+    Private Sub frmCategoryAnalysis_Resize(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs)
+    End Sub
+
+#End Region
+
+#Region " Events "
+
+    Private Sub frmCategoryAnalysis_Load(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs)
+    End Sub
+
+    Private Sub grd_CellClick(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.Grid.GridCellClickEventArgs)
+    End Sub
+
+#End Region
+
+#Region " Grid Right click "
+
+    Public Sub GridRightClickEvent(ByVal rowindex As Integer)
+    End Sub
+
+    Private Sub grdGT_LeftColChanged(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.Grid.GridRowColIndexChangedEventArgs)
+    End Sub
+
+#End Region
+
+#Region " Functions "
+
+#End Region
+
+#Region " ICustomizable "
+
+    ''' <summary>
+    ''' Not bound to any interface member.
+    ''' </summary>
+    Public Sub RefreshReport(ByVal sender As Object)
+    End Sub
+
+    ''' <summary>
+    ''' Private, so it can be called only through an ICustomizable reference.
+    ''' </summary>
+    Private Sub ShowCustomize(ByVal eTab As BELMEVEL.eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements BELMEVEL.ICustomizable.ShowCustomize
+
+    End Sub
+
+#End Region
+
+#Region " IWindowID "
+
+    ''' <summary>
+    ''' The ID is the fixed prefix plus OptionID, so two windows with the same option ID share
+    ''' one ID.
+    ''' </summary>
+    Public Function GetWindowID() As String Implements BELMEVEL.IWindowID.GetWindowID
+        Return "RA_Stock_Cat:" & DisplayOptions.OptionID
+    End Function
+
+#End Region
+
+#Region " Drilldown "
+    Private Sub frmCategoryAnalysis_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    End Sub
+
+    Private Sub drilldown(ByVal rowindex As Integer, ByVal colindex As Integer)
+    End Sub
+
+#End Region
+
+#Region " Keyboard Event "
+    ''' <summary>
+    ''' One handler serves both grids, so sender is the only way to tell grd and grdGT apart.
+    ''' </summary>
+    Private Sub grd_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grd.KeyDown, grdGT.KeyDown
+    End Sub
+
+#End Region
+
+#Region " Cell Double Click Event "
+    ''' <summary>
+    ''' Shared by grd and grdGT, so sender identifies which grid was double-clicked.
+    ''' </summary>
+    Private Sub grd_CellDoubleClick(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.Grid.GridCellClickEventArgs) Handles grd.CellDoubleClick, grdGT.CellDoubleClick
+    End Sub
+#End Region
+
+#Region " IReportForm "
+    Public Sub UpdateReport() Implements BELMEVEL.IReportForm.UpdateReport
+    End Sub
+
+    Public Overloads Sub SetParam(Optional ByVal fileName As String = "") Implements BELMEVEL.IReportForm.SetParam
+        DisplayOptions.SetValue_Filename(fileName)
+    End Sub
+
+    ''' <summary>
+    ''' CType throws InvalidCastException for any other options type. Nothing gets past the cast
+    ''' but then fails on ReportName.
+    ''' </summary>
+    Public Overloads Sub SetParam(ByVal Options As Object) Implements BELMEVEL.IReportForm.SetParam
+        'set local
+        DisplayOptions = CType(Options, ParamCategoryAnalysis)
+        'set form 
+        Me.Text = DisplayOptions.ReportName
+    End Sub
+
+    Public Sub ResizeToFit() Implements BELMEVEL.IReportForm.ResizeToFit
+
+    End Sub
+
+    Public Function GetReportTitle() As String Implements BELMEVEL.IReportForm.GetReportTitle
+    End Function
+
+    Public Function GetDateRange() As String Implements BELMEVEL.IReportForm.GetDateRange
+    End Function
+
+    Public Function GetGridMergeOrder() As Boolean() Implements BELMEVEL.IReportForm.GetGridMergeOrder
+    End Function
+
+    Public Function GetGrids() As Syncfusion.Windows.Forms.Grid.GridControl() Implements BELMEVEL.IReportForm.GetGrids
+        ' Dim Grids(1) holds two elements. Callers receive grd at index 0 and grdGT at index
+        ' 1.
+        Dim Grids(1) As Syncfusion.Windows.Forms.Grid.GridControl
+        Grids(0) = grd
+        Grids(1) = grdGT
+        Return Grids
+    End Function
+
+#End Region
+
+End Class

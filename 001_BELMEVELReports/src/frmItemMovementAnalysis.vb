@@ -1,0 +1,346 @@
+Option Strict Off
+Option Explicit On
+
+Imports System.IO
+Imports BELMEVEL.Reports.Collection.ItemMovementAnalysis
+Imports Syncfusion.Windows.Forms.Grid
+
+<System.Serializable()> _
+<ColorScheme(ENUM_COLORSCHEME.RED)> _
+Partial Public Class frmItemMovementAnalysis
+    Inherits BaseReports
+    Implements IReportForm, IWindowID
+
+
+#Region "Enumerators"
+
+    ' Grid column index
+    Private Enum ECol As Integer
+        ''' <summary>
+        ''' Column 0 is the grid's row header, so data columns begin at 1. PrepareGridHeader sets
+        ''' ColCount to 6, which must match the highest value here if a column is added.
+        ''' </summary>
+        COL1 = 1
+        Particulars = 2
+        Quantity = 3
+        BasicRate = 4
+        EffectiveRate = 5
+        Value = 6
+    End Enum
+
+#End Region
+
+#Region "Data Members"
+
+    Private DisplayOptions As ParamItemMovementAnalysis
+    Private data As BELMEVEL.Reports.Collection.ItemMovementAnalysis.Data
+    Private GrandQuantity As Decimal
+    Private GrandValue As Decimal
+    Private GrandRate As Decimal
+    ''' <summary>
+    ''' Equals ECol.Particulars, the first column that holds text and figures.
+    ''' </summary>
+    Private Const lStartCol As Integer = 2
+    ''' <summary>
+    ''' The thick top border of the body is drawn on this row in PutBorders. It stays 0, the header
+    ''' row, until assigned.
+    ''' </summary>
+    Private lStartRow As Integer
+
+
+#End Region
+
+#Region "Constructors"
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+    End Sub
+#End Region
+
+#Region "Functions"
+
+    Private Sub Customize()
+
+        SetXMLTags("BELMEVELDoc", "Report", "frmROItemMovementAnalysis")
+
+    End Sub
+
+
+    ''' <summary>
+    ''' Only the header row exists after this, and body rows are added later. Quantity and
+    ''' EffectiveRate get no header text.
+    ''' </summary>
+    Private Sub PrepareGridHeader()
+        grd.ColCount = 6
+
+        grd.RowCount = 1
+
+        grd(0, ECol.Particulars) = "Particulars"
+        grd(0, ECol.BasicRate) = "Rate"
+        grd(0, ECol.Value) = "Amount"
+
+        grd.ColWidths(ECol.COL1) = 15
+        grd.ColWidths(ECol.Particulars) = 40
+        grd.ColWidths(ECol.Quantity) = 15
+        grd.ColWidths(ECol.BasicRate) = 11
+        grd.ColWidths(ECol.EffectiveRate) = 11
+        grd.ColWidths(ECol.Value) = 12
+
+        grd.RowHeights(-1) = ROW_HEIGHT
+
+
+    End Sub
+
+    ''' <summary>
+    ''' Every range runs down to grd.RowCount, so call this after all rows are filled. Rows added
+    ''' afterwards get no borders.
+    ''' </summary>
+    Private Sub PutBorders()
+
+        Dim lCol As Integer, lRow As Integer
+
+        ' Thick outline
+
+        ' left
+        With grd.Model
+            .Ranges(grd.GetCellAddress(0, ECol.COL1), grd.GetCellAddress(grd.RowCount, ECol.COL1)).CellProperties.Borders.Right = New GridBorder(True, Color.Black, GridBorderStyle.Solid)
+
+            ' top
+            .Ranges(grd.GetCellAddress(lStartRow, ECol.Particulars), grd.GetCellAddress(lStartRow, ECol.Value)).CellProperties.Borders.Top = New GridBorder(True, Color.Black, GridBorderStyle.Solid)
+
+            ' thick right
+            .Ranges(grd.GetCellAddress(0, ECol.Value), grd.GetCellAddress(grd.RowCount, ECol.Value)).CellProperties.Borders.Right = New GridBorder(True, Color.Black, GridBorderStyle.Solid)
+
+            ' thick bottom
+            .Ranges(grd.GetCellAddress(grd.RowCount, ECol.COL1), grd.GetCellAddress(grd.RowCount, ECol.Value)).CellProperties.Borders.Bottom = New GridBorder(True, Color.Black, GridBorderStyle.Solid)
+
+            ' Thin Outline
+
+            ' Vertical
+            .Ranges(grd.GetCellAddress(lStartRow + 1 - 1, ECol.Particulars), grd.GetCellAddress(grd.RowCount - 1, ECol.Value)).CellProperties.Borders.Right = New GridBorder(True, Color.Black, GridBorderStyle.Solid)
+
+            ' horizontal
+
+
+            For lCol = ECol.Particulars To ECol.Value - 1 Step 1
+
+                ' Horizontal lines cover columns Particulars to EffectiveRate only. The Value
+                ' column gets a bottom line only from the thick bottom border on the last row.
+                .Ranges(grd.GetCellAddress(1, lCol), grd.GetCellAddress(grd.RowCount, lCol)).CellProperties.Borders.Bottom = New GridBorder(True, Color.Black, GridBorderStyle.Solid)
+
+            Next lCol
+
+        End With
+
+
+    End Sub
+
+    Private Sub PutHeader(ByVal sInOut As String, ByRef lRow As Integer, ByRef lCol As Integer)
+        grd.Item(lCol, lRow) = sInOut
+    End Sub
+
+    ''' <summary>
+    ''' Writes one body row and moves lRow on by one, so repeated calls fill consecutive rows.
+    ''' </summary>
+    Private Sub PutQtyRateValue(ByRef lRow As Integer, ByVal cQty As Decimal, ByVal sUnitOfMeasure As String, ByVal cEffRate As Decimal, ByVal cValue As Decimal, ByRef lCol As Integer, ByVal cBasicRate As Decimal, ByVal iDecimalPlaces As Integer)
+
+        With grd.Model
+
+            '<summary>Quantity</summary>
+            grd.Item(ECol.Quantity, lRow) = cQty
+            ' The format is "N" plus a digit count. For example, "N" & 2 gives "N2", which shows
+            ' 1234.5 as 1,234.50 where the culture uses those separators.
+            grd.CurrentCell.Parent.Format = "N" & Develop.DataAccess.UserProfile.mQtyDecimalPlaces
+
+            '<summary>Basic Rate</summary>
+            grd.Item(ECol.BasicRate, lRow) = cBasicRate
+
+            ' A zero rate gets the plain "N" format instead of the given decimal places.
+            If grd.Item(ECol.BasicRate, lRow) <> 0 Then
+                grd.CurrentCell.Parent.Format = "N" & iDecimalPlaces
+            Else
+                grd.CurrentCell.Parent.Format = "N"
+            End If
+
+            ' A negative quantity colours the whole Quantity to Value span red, not only the
+            ' quantity cell. The amount check below does the same.
+            If CDec(grd.Item(ECol.Quantity, lRow)) < 0 Then
+                .Ranges(grd.CellRange(lRow, ECol.Quantity, lRow, ECol.Value)).CellProperties.ForeColor = Color.Red
+            End If
+
+
+            '<summary>Effective Rate</summary>
+            grd.Item(ECol.EffectiveRate, lRow) = cEffRate
+
+            If grd.Item(ECol.EffectiveRate, lRow) <> 0 Then
+                grd.CurrentCell.Parent.Format = "N" & Develop.DataAccess.UserProfile.mValDecimalPlaces
+            Else
+                grd.CurrentCell.Parent.Format = "N"
+            End If
+
+            '<summary>Amount</summary>
+            grd.Item(ECol.Value, lRow) = cValue
+
+            grd.CurrentCell.Parent.Format = "N" & Develop.DataAccess.UserProfile.mValDecimalPlaces
+
+            If CDec(grd.Item(ECol.Value, lRow)) < 0 Then
+                .Ranges(grd.CellRange(lRow, ECol.Quantity, lRow, ECol.Value)).CellProperties.ForeColor = Color.Red
+            End If
+
+            lRow = lRow + 1
+
+        End With
+
+
+    End Sub
+
+    ''' <summary>
+    ''' Writes one grid row per group, wrapped in an open and a close tag named by sTag with the
+    ''' group key as the NAME attribute. An empty collection adds nothing and leaves rowIndex
+    ''' unchanged.
+    ''' </summary>
+    Private Sub FillXmlSupplierBuyerTransfer(ByVal name As String, ByRef rowIndex As Integer, ByVal rows As RowCollection, ByVal sTag As String)
+        Dim group As GridGroup
+
+        ' Iterate through Supplier
+        For Each group In rows
+
+            ' Place the beginning Tag
+            sTagAttributeValue.Append(GetXML(sTag, "", " NAME=" & quote & group.Key & quote, eTagType.OPEN))
+
+            ' group(0) is passed as the effective rate, group(1) as the basic rate and group(2) as
+            ' the amount. Groups with ItemGroup 0 format the basic rate with quantity decimal
+            ' places, and all other groups use rate decimal places.
+            Call PutQtyRateValue(rowIndex, group.Quantity, "", group(0), group(2), ECol.COL1, group(1), IIf(group.ItemGroup = 0, Develop.DataAccess.UserProfile.mQtyDecimalPlaces, Develop.DataAccess.UserProfile.mRateDecimalPlaces))
+
+            ' Place the closing tag
+            sTagAttributeValue.Append(GetXML(sTag, "", "", eTagType.CLOSE))
+
+        Next group
+
+    End Sub
+
+#End Region
+
+#Region "Events"
+    Private Sub frmROItemMovementAnalysis_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+
+        Customize()
+
+        ' File menu item 5 is enabled only when at least one division exists.
+        EnableDisableFormMenuItems(eMenuBar.File, 5, GetDivisionCount() > 0)
+        EnableDisableFormMenuItems(eMenuBar.File, 8, True) ' Enable print setup option
+        EnableDisableFormMenuItems(eMenuBar.ViewMenu, 0, True) ' Enable toolbar option menu
+        mObjMenu.RestoreToolbar()
+    End Sub
+    'Handles resizing of the form
+    Private Sub frmROItemMovementAnalysis_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
+
+        Try
+        Catch
+            LogError(Me.Name, "Resize", Err.Number, Err.Description)
+        End Try
+
+    End Sub
+    'Added to trap keydown event
+    Private Sub frmItemMovementAnalysis_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+        HandleKeyPress(Me.ActiveControl, e)
+    End Sub
+    Private Sub grd_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grd.KeyDown
+
+        ' Errors are logged, not rethrown, so a failure here does not escape the key handler.
+        Try
+
+
+            HandleGridKeyDown(grd, e, 2)
+
+            Return
+
+        Catch
+            LogError(Me.Name, "grd_KeyDown", Err.Number, Err.Description)
+        End Try
+    End Sub
+    'Handles Double Click event on grid
+    Private Sub grd_CellDoubleClick(ByVal sender As System.Object, ByVal e As Syncfusion.Windows.Forms.Grid.GridCellClickEventArgs) Handles grd.CellDoubleClick
+        Try
+            ' Commits any pending cell edit before drilling down.
+            grd.AcceptText()
+            ' Clicks with a negative column index are ignored.
+            If e.ColIndex >= 0 Then
+                DrillDown(e.RowIndex, e.ColIndex)
+            Else
+                Return
+            End If
+        Catch
+            LogError(Me.Name, "grd_CellDoubleClick", Err.Number, Err.Description)
+        End Try
+    End Sub
+
+    Private Sub DrillDown(ByVal rowIndex As Integer, ByVal colIndex As Integer)
+    End Sub
+
+#End Region
+
+#Region "Interface"
+
+    Public Sub RefreshReport(ByVal sender As Object) Implements IReportForm.RefreshReport
+
+    End Sub
+
+    Function GetWindowID() As String Implements IWindowID.GetWindowID
+
+    End Function
+#End Region
+
+    ''' <summary>
+    ''' Because it is Private, this member can be reached only through the ICustomizable interface.
+    ''' </summary>
+    Private Sub ShowCustomize(ByVal eTab As BELMEVEL.eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements ICustomizable.ShowCustomize
+
+        Call mCustomizeTabs.ShowCustomize((eTab), iUserTabIndex)
+
+    End Sub
+
+#Region "Set Params"
+
+    Public Overloads Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
+    End Sub
+
+    Public Overloads Sub SetParam(ByVal Options As Object) Implements IReportForm.SetParam
+
+        ' Throws InvalidCastException if Options is not a ParamItemMovementAnalysis. Passing
+        ' Nothing sets DisplayOptions to Nothing.
+        DisplayOptions = CType(Options, ParamItemMovementAnalysis)
+
+    End Sub
+
+    Public Sub ResizeToFit() Implements IReportForm.ResizeToFit
+    End Sub
+
+    Public Sub UpdateReport() Implements IReportForm.UpdateReport
+    End Sub
+
+    Public Function GetReportTitle() As String Implements IReportForm.GetReportTitle
+    End Function
+
+    Public Function GetDateRange() As String Implements IReportForm.GetDateRange
+    End Function
+
+    Public Function GetGridMergeOrder() As Boolean() Implements IReportForm.GetGridMergeOrder
+
+    End Function
+
+    Public Function GetGrids() As Syncfusion.Windows.Forms.Grid.GridControl() Implements IReportForm.GetGrids
+
+    End Function
+
+#End Region
+
+    Protected Overloads Overrides Function GetXML() As String
+
+    End Function
+
+End Class

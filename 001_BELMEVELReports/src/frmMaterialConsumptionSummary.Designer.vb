@@ -1,0 +1,45 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmMaterialConsumptionSummary
+    Inherits BaseReports
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+
+        End If
+        MyBase.Dispose(disposing)
+
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Me.pnlGridContainer = New System.Windows.Forms.Panel
+        Me.SuspendLayout()
+        '
+        'pnlGridContainer
+        '
+        Me.pnlGridContainer.Name = "pnlGridContainer"
+        '
+        'frmMaterialConsumptionSummary
+        '
+        Me.Controls.Add(Me.pnlGridContainer)
+        Me.Name = "frmMaterialConsumptionSummary"
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents pnlGridContainer As System.Windows.Forms.Panel
+    Public WithEvents grdGT As GridExtensions.MyGridControl
+    Public WithEvents grd As GridExtensions.MyGridControl
+End Class

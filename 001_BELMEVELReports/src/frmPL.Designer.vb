@@ -1,0 +1,28 @@
+Partial Class frmPL
+    Inherits BELMEVEL.Reports.BaseReports
+
+    'Form overrides dispose to clean up the component list.
+    Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
+        If Disposing Then
+            If Not components Is Nothing Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(Disposing)
+    End Sub
+
+    Friend WithEvents Label101 As System.Windows.Forms.Label
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Public ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents pnlGridContainer As System.Windows.Forms.Panel
+    Public WithEvents grd As GridExtensions.MyGridControl
+    Public WithEvents grdGT As GridExtensions.MyGridControl
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+    End Sub
+End Class

@@ -1,0 +1,48 @@
+Partial Class frmReOrderStatus
+    Inherits BaseReports
+
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            Me.Leave_MDIChild()
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    Public WithEvents grd As Global.GridExtensions.MyGridControl
+    Friend WithEvents pnlGridContainer As System.Windows.Forms.Panel
+    Friend WithEvents grdGT As Global.GridExtensions.MyGridControl
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Me.pnlGridContainer = New System.Windows.Forms.Panel
+        Me.grdGT = New Global.GridExtensions.MyGridControl
+        CType(Me.grdGT, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'pnlGridContainer
+        '
+        Me.pnlGridContainer.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.pnlGridContainer.Name = "pnlGridContainer"
+        '
+        'grdGT
+        '
+        Me.grdGT.Location = New System.Drawing.Point(48, 216)
+        Me.grdGT.Name = "grdGT"
+        '
+        'frmReOrderStatus
+        '
+        Me.ClientSize = New System.Drawing.Size(440, 285)
+        Me.Controls.Add(Me.grdGT)
+        Me.Controls.Add(Me.pnlGridContainer)
+        Me.Name = "frmReOrderStatus"
+        CType(Me.grdGT, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class

@@ -1,0 +1,19 @@
+Partial Class frmStockSummaryNew
+	Inherits BELMEVEL.Reports.BaseReports
+
+	Protected Overrides Sub Dispose(ByVal Disposing As Boolean)
+	End Sub
+	Friend WithEvents pnlGridContainer As System.Windows.Forms.Panel
+	Public WithEvents grd As GridExtensions.MyGridControl
+	Public WithEvents grdGT As GridExtensions.MyGridControl
+
+	'Required by the Windows Form Designer
+	Private components As System.ComponentModel.IContainer
+
+	'NOTE: The following procedure is required by the Windows Form Designer
+	'It can be modified using the Windows Form Designer.  
+	'Do not modify it using the code editor.
+	<System.Diagnostics.DebuggerStepThrough()> _
+	Private Sub InitializeComponent()
+	End Sub
+End Class

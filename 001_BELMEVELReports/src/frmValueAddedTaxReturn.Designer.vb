@@ -1,0 +1,65 @@
+Partial Class frmValueAddedTaxReturn
+
+    'Form overrides dispose to clean up the component list.
+    Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
+        If Disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(Disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Public ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents pnlGridContainer As System.Windows.Forms.Panel
+    Public WithEvents grd As GridExtensions.MyGridControl
+    Friend WithEvents grdGT As GridExtensions.MyGridControl
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmValueAddedTaxReturn))
+        Me.pnlGridContainer = New System.Windows.Forms.Panel
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        Me.grdGT = New GridExtensions.MyGridControl
+        Me.pnlGridContainer.SuspendLayout()
+        Me.grdGT.BeginInit()
+        Me.SuspendLayout()
+        '
+        'pnlGridContainer
+        '
+        Me.pnlGridContainer.AllowDrop = True
+        Me.pnlGridContainer.Controls.Add(Me.grdGT)
+        Me.pnlGridContainer.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.pnlGridContainer.Location = New System.Drawing.Point(0, 0)
+        Me.pnlGridContainer.Name = "pnlGridContainer"
+        Me.pnlGridContainer.Size = New System.Drawing.Size(544, 109)
+        Me.pnlGridContainer.TabIndex = 12
+        '
+        'grdGT
+        '
+        Me.grdGT.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.grdGT.Location = New System.Drawing.Point(0, 0)
+        Me.grdGT.Name = "grdGT"
+        Me.grdGT.Size = New System.Drawing.Size(544, 109)
+        Me.grdGT.TabIndex = 0
+        '
+        'frmValueAddedTaxReturn
+        '
+        Me.AccessibleName = Nothing
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        Me.Controls.Add(Me.pnlGridContainer)
+        Me.Name = "frmValueAddedTaxReturn"
+        Me.Size = New System.Drawing.Size(544, 109)
+        Me.pnlGridContainer.ResumeLayout(False)
+        Me.grdGT.EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class

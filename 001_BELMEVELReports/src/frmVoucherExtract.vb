@@ -1,0 +1,158 @@
+#Region " Imports "
+
+Imports System
+Imports System.Drawing
+Imports Microsoft.VisualBasic
+Imports System.Collections
+Imports System.Windows.Forms
+
+Imports BELMEVEL
+Imports Extension
+
+#End Region
+
+<Serializable(), _
+ ColorScheme(ENUM_COLORSCHEME.DAYBOOK_COLORSCHEME)> _
+Public Class frmVoucherExtract
+	Inherits BaseReports
+	Implements IReportForm, IWindowID
+
+	Public DisplayOptions As ParamVoucherExtract
+	Dim rsParent As ADODB.Recordset
+	Dim rsLedger As ADODB.Recordset
+	Dim rsRegExtract As ADODB.Recordset
+	Dim rsExtractDetail As ADODB.Recordset
+	''' <summary>
+	''' The values are fixed grid column indexes starting at 3. Editing a number moves which
+	''' column that name addresses everywhere ECOL is used.
+	''' </summary>
+	Private Enum ECOL As Integer
+		ID = 3
+		PARTICULARS = 4
+		In_Qty = 5
+		In_Rate = 6
+	End Enum
+	Dim iArLevel() As Integer
+	''' <summary>
+	''' Hashtable keys and values are untyped Object, so reads need casts. A lookup of a missing
+	''' key returns Nothing rather than throwing.
+	''' </summary>
+	Dim dic_1st_Index As Hashtable
+	Dim dic_2nd_Index As Hashtable
+	Dim bIsFirstShow As Boolean
+	Dim sVchTypeID As String
+	Dim iStartCol As Int32
+	Dim dStartrow As Int32
+	Dim iFirstIndexCol As Int32
+	Dim iSecondIndexCol As Int32
+	''' <summary>
+	''' In VB.NET both names in one Dim share the trailing type: iLevel and iExpandLevel are
+	''' both Integer, and on the next line both totals are Decimal.
+	''' </summary>
+	Private iLevel, iExpandLevel As Integer
+	Dim cDrTotal, cCrTotal As Decimal
+
+	Public Sub New()
+	End Sub
+
+	Private Sub frmVoucherExtract_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	End Sub
+
+	Private Sub frmVoucherExtract_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	End Sub
+
+	Private Sub grdGT_LeftColChanged(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.Grid.GridRowColIndexChangedEventArgs)
+	End Sub
+
+	Private Sub MakeColumn()
+	End Sub
+
+	Private Sub PutColorLine(ByRef dcolorrow As Int32)
+	End Sub
+
+	Private Sub SetTitle()
+	End Sub
+
+	Private Sub PutGrandTotalxml(ByVal data As BELMEVEL.Reports.Collection.VoucherExtact.Data)
+	End Sub
+
+	Private Sub FillColumn(ByRef rowIndex As Int32, ByRef col As Int32, ByVal row As BELMEVEL.Reports.Collection.VoucherExtact.Row, Optional ByVal bShowConsumption As Boolean = False)
+	End Sub
+
+	Private Sub FillRows(ByRef rows As BELMEVEL.Reports.Collection.VoucherExtact.RowCollection, ByRef level As Int32, Optional ByVal startRow As Int32 = -1)
+	End Sub
+
+	Private Sub Customize()
+	End Sub
+
+#Region " UpdatePeriodMenu implementation "
+	Public Sub RefreshReport(ByVal sender As Object) Implements IRefreshable.RefreshReport
+	End Sub
+#End Region
+
+#Region " ICustomizable Implementation "
+	Private Sub ShowCustomize(ByVal eTab As eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements ICustomizable.ShowCustomize
+		' Me is passed so the base builds the tabbed customize view for this form.
+		' selectControl is not forwarded.
+		MyBase.ShowTabbedCustomize(Me, eTab, iUserTabIndex)  ' Call to form
+	End Sub
+
+
+#End Region
+
+#Region " IWindowID Implementation "
+
+	Public Function GetWindowID() As String Implements IWindowID.GetWindowID
+	End Function
+
+	Public Sub _Preview() Implements IReportForm._Preview
+	End Sub
+
+#End Region
+
+
+	Public Sub _ShowExportDialog() Implements IReportForm._ShowExportDialog
+	End Sub
+
+	''' <summary>
+	''' For SetParam, a call with no argument binds to this Optional String overload. A
+	''' non-String argument binds to the Object overload below.
+	''' </summary>
+	Public Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
+	End Sub
+
+	Public Sub SetParam(ByVal Options As Object) Implements IReportForm.SetParam
+	End Sub
+
+	Public Sub ResizeToFit() Implements IResizableComponent.ResizeToFit
+	End Sub
+
+	Public Sub UpdateReport() Implements IReportForm.UpdateReport
+
+	End Sub
+
+	Public Function GetReportTitle() As String Implements IReportForm.GetReportTitle
+	End Function
+
+	Public Function GetDateRange() As String Implements IReportForm.GetDateRange
+	End Function
+
+	Public Function GetGridMergeOrder() As Boolean() Implements IReportForm.GetGridMergeOrder
+	End Function
+
+	Public Function GetGrids() As Syncfusion.Windows.Forms.Grid.GridControl() Implements IReportForm.GetGrids
+	End Function
+
+	Private Sub frmVoucherExtract_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+	End Sub
+
+	''' <summary>
+	''' Handles grd.KeyDown compiles only because the designer part of this partial class
+	''' declares grd WithEvents.
+	''' </summary>
+	Private Sub grd_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grd.KeyDown
+	End Sub
+
+	Protected Overrides Function GetXML() As String
+	End Function
+End Class

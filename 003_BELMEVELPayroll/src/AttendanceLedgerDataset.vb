@@ -1,0 +1,2 @@
+Partial Class AttendanceLedgerDataset
+End Class

@@ -1,0 +1,93 @@
+#Region " Imports "
+
+Imports System
+Imports System.ComponentModel
+Imports System.Data.OleDb
+Imports BELMEVEL.Base
+
+#End Region
+
+#Region " BaseChildView class "
+
+''' <summary>
+''' Base view for child rows tied to an owner entity.
+''' </summary>
+<Serializable()> _
+Public MustInherit Class BaseChildView
+    Inherits BaseView
+    Implements IBaseChildView
+
+#Region " Variables "
+
+#End Region
+
+#Region " Properties "
+
+#End Region
+
+#Region " Constructors "
+
+    ''' <summary>
+    ''' Both constructors pass Nothing for both BaseView arguments. The table, key and load
+    ''' arguments are not forwarded.
+    ''' </summary>
+    Public Sub New(ByVal owner As BaseEntity, ByVal sTableName As String, ByVal sPrimaryKeyFieldName As String, ByVal bLoadAllData As Boolean)
+        MyBase.New(Nothing, Nothing)
+
+    End Sub
+
+    Public Sub New(ByVal owner As BaseEntity, ByVal sTableName As String, ByVal sPrimaryKeyFieldName As String)
+        MyBase.New(Nothing, Nothing)
+
+    End Sub
+
+#End Region
+
+#Region " Methods "
+
+    ''' <summary>
+    ''' Friend, so code outside this assembly cannot reach the owner here. The getter returns
+    ''' Nothing.
+    ''' </summary>
+    Friend Overridable ReadOnly Property OwnerEntity() As IBaseEntity
+        Get
+            Return Nothing
+        End Get
+    End Property
+
+    Public Overrides Function GetByPrimaryKey(ByVal primaryKey As Integer) As IBaseEntity Implements IBaseView.GetByPrimaryKey
+
+    End Function
+
+    Public Function IsValid() As Boolean Implements IBaseChildView.IsValid
+
+    End Function
+
+#End Region
+
+#Region " VIEW Methods Made For Base Class "
+
+    Protected Overrides Function GetViewQuery() As String
+
+    End Function
+
+#End Region
+
+#Region " Inheritables "
+
+    ''' <summary>
+    ''' Update takes the parent key, matching BaseChildEntity.Save.
+    ''' </summary>
+    Public Sub Update(ByVal parentID As Integer) Implements IBaseChildView.Update
+
+    End Sub
+
+    Public Overridable Sub Delete() Implements IBaseChildView.Delete
+
+    End Sub
+
+#End Region
+
+End Class
+
+#End Region

@@ -1,0 +1,188 @@
+#Region " Imports "
+
+#Region " Standard "
+
+Imports System
+Imports System.ComponentModel
+
+Imports System.Xml.Linq
+Imports Microsoft.VisualBasic
+
+#End Region
+
+#Region " BELMEVEL "
+
+Imports BELMEVEL
+
+#End Region
+
+#End Region
+
+#Region " BaseEntity class "
+
+''' <summary>
+''' Base for master records. It adds shared save and delete events, XML export and copying to
+''' another company.
+''' </summary>
+<Serializable()> _
+Public MustInherit Class BaseMasterEntity
+    Inherits BaseEntity
+    Implements IBaseMasterEntity
+
+#Region " Events "
+
+    ''' <summary>
+    ''' These events are Shared, so one handler sees saves and deletes of every master entity, and
+    ''' sender tells them apart. A handler stays attached until RemoveHandler is called.
+    ''' </summary>
+    Public Shared Event BeforeSave(ByVal sender As Object, ByRef e As System.ComponentModel.CancelEventArgs)
+
+    Public Shared Event AfterSave(ByVal sender As Object)
+    ''' <summary>
+    ''' CancelEventArgs lets a handler request cancellation through its Cancel property.
+    ''' </summary>
+    Public Shared Event BeforeDelete(ByVal sender As Object, ByRef e As System.ComponentModel.CancelEventArgs)
+
+    Public Shared Event AfterDelete(ByVal sender As Object)
+
+
+#End Region
+
+    Protected Sub FireBeforeSave(ByVal sender As Object, ByRef e As System.ComponentModel.CancelEventArgs)
+
+    End Sub
+
+    Protected Sub FireAfterSave(ByVal sender As Object)
+
+
+    End Sub
+
+    Protected Sub FireBeforeDelete(ByVal sender As Object, ByRef e As System.ComponentModel.CancelEventArgs)
+
+    End Sub
+
+    Protected Sub FireAfterDelete(ByVal sender As Object)
+
+    End Sub
+
+#Region " Constructors "
+    Public Sub New(ByVal _view As BaseView, ByVal row As System.Data.DataRow)
+        MyBase.New()
+
+    End Sub
+
+    Public Sub New(ByVal _view As BaseView)
+        MyBase.New()
+
+    End Sub
+
+#End Region
+
+#Region " Variables "
+
+#End Region
+
+#Region " Properties "
+
+
+#End Region
+
+#Region " Methods "
+
+    Public Overridable Overloads Sub Reload() Implements IBaseMasterEntity.Reload
+
+    End Sub
+
+    ''' <summary>
+    ''' Protected Friend: subclasses and code in this assembly can call it, but outside callers
+    ''' cannot.
+    ''' </summary>
+    Protected Friend Overridable Overloads Sub PostSaveSucceededProcess() Implements IBaseMasterEntity.PostSaveSucceededProcess
+
+    End Sub
+
+#End Region
+
+
+    ''' <summary>
+    ''' This function describes the primary key as being unique.
+    ''' This behaviour should be ok for most dataclasses, 
+    ''' but can be overrided in those that need a more complex 
+    ''' model to determine equality
+    ''' </summary>
+    Public Overrides Function Equals(ByVal obj As Object) As Boolean
+
+    End Function
+
+    ''' <summary>
+    ''' GetXML and LoadXML implement IBaseMasterEntity members. GetXElement does not, so it is
+    ''' reachable only through the class.
+    ''' </summary>
+    Public Overridable Function GetXML() As String Implements IBaseMasterEntity.GetXML
+
+    End Function
+
+    Public Overridable Function LoadXML(ByVal doc As String) As Boolean Implements IBaseMasterEntity.LoadXML
+
+
+    End Function
+
+    Public Overridable Function GetXElement() As XElement
+
+    End Function
+
+
+#Region " Methods "
+
+
+    Public Overridable Overloads Sub Delete() Implements IBaseMasterEntity.Delete
+
+    End Sub
+
+    Public Overridable Overloads Function IsValid() As Boolean Implements IBaseMasterEntity.IsValid
+
+    End Function
+
+
+    Public Overridable Overloads Sub Save() Implements IBaseMasterEntity.Save
+
+    End Sub
+
+#End Region
+
+#Region " Save Workflow Task Info "
+
+    ''' <summary>
+    ''' IsDeleted defaults to False, so ordinary saves need not pass it.
+    ''' </summary>
+    Public Sub SaveVersionHistory(ByVal windowID As String, Optional ByVal IsDeleted As Boolean = False, Optional ByVal name As String = "")
+
+    End Sub
+
+#End Region
+
+#Region " Copy Methods "
+
+    ''' <summary>
+    ''' Takes the record's key and a target ICompanyAccount.
+    ''' </summary>
+    Public Function CopyTo(ByVal PrimaryKey As Integer, ByVal DestinationCompany As ICompanyAccount) As Boolean
+
+    End Function
+
+#End Region
+
+#Region " Dispose Implmentation "
+
+    ''' <summary>
+    ''' Overrides the BaseEntity overload, so further subclasses override this one in turn.
+    ''' </summary>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+
+    End Sub
+
+#End Region
+
+End Class
+
+#End Region

@@ -1,0 +1,60 @@
+Imports Infra = BELMEVEL.Infrastructure
+Imports System.Xml.Serialization
+Imports BELMEVEL.Infrastructure
+
+''' <summary>
+''' Options panel for the pay sheet report; group and grand totals are only enabled while groups are
+''' included.
+''' </summary>
+Friend Class CustomizePaysheet
+    Inherits BaseCustomizeControl
+    Implements IReportCustomizeDialog
+
+
+    Public displayOptions As ParamPaysheet
+
+
+    Public Sub New(ByVal prop As ParamPaysheet)
+        Me.InitializeComponent()
+        displayOptions = CType(prop, ParamPaysheet)
+        Me.UpdateControls(prop)
+    End Sub
+    Public Function GetObjectToSerialize() As Object Implements BELMEVEL.Infrastructure.IReportCustomizeDialog.GetObjectToSerialize
+        Return displayOptions
+    End Function
+
+    Public Function GetReportWindowID() As String Implements BELMEVEL.Infrastructure.IReportCustomizeDialog.GetReportWindowID
+        Return "PMSRV0019"
+    End Function
+
+    Public Sub UpdateControls(ByVal prop As Object) Implements BELMEVEL.Infrastructure.IReportCustomizeDialog.UpdateControls
+        ' A prop of another type throws InvalidCastException, and Nothing fails at the first
+        ' member read in the With block.
+        Me.displayOptions = CType(prop, ParamPaysheet)
+        With displayOptions
+            IfValue(.NetAmount, Me.chkNetAmountColumn.Checked)
+            IfValue(.ZeroEntries, Me.chkZeroEntries.Checked)
+            IfValue(.IncludeGroups, Me.chkIncludeGroups.Checked)
+            IfValue(.GroupTotal, chkGroupTotal.Checked)
+            IfValue(.GrandTotal, chkGrandTotal.Checked)
+
+            ' Runs after the IfValue calls, so the enabled state follows the include-groups box as
+            ' it stands then.
+            If Me.chkIncludeGroups.Checked Then
+                Me.chkGroupTotal.Enabled = True
+                Me.chkGrandTotal.Enabled = True
+            Else
+                Me.chkGroupTotal.Enabled = False
+                Me.chkGrandTotal.Enabled = False
+            End If
+
+        End With
+    End Sub
+    Public Sub UpdateReportParameters()
+    End Sub
+    Private Sub chkIncludeGroups_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+
+End Class

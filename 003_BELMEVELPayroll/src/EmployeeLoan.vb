@@ -1,0 +1,307 @@
+''' <summary>
+''' A loan granted to one employee. All setters go through AssignPropertyValue, and Save
+''' persists only while bDirty is True.
+''' </summary>
+Public Class EmployeeLoan
+    Inherits BaseMasterEntity
+    Implements IEmployeeLoan
+
+#Region " Class Member Declarations "
+    Private m_oEmployee As IEmployee
+    Private m_oLoan As ILoan
+    Private m_dApplicationDate As Date
+    Private m_dInterestRate As Decimal
+    Private m_dLoanAmount As Decimal
+    Private m_dMaxCarryForwardAmount As Decimal
+    Private m_iNoOfInstallment As Integer
+    Private m_dSanctionDate As Date
+    Private m_dTotalAmount As Decimal
+    Private mAlterID As Integer
+#End Region
+#Region " Enums "
+
+#End Region
+
+#Region " Constructors "
+
+    Public Sub New(ByVal view As EmployeeLoanView, ByVal row As DataRow)
+        MyBase.New(view)
+    End Sub
+
+    Public Sub New(ByVal view As EmployeeLoanView)
+        MyBase.New(view)
+    End Sub
+
+    ''' <summary>
+    ''' Passes Nothing as the view.
+    ''' </summary>
+    Public Sub New()
+        MyBase.New(Nothing)
+    End Sub
+
+
+#End Region
+
+#Region " IEmployeeLoan Interface "
+
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+    End Sub
+
+    Public ReadOnly Property View() As IEmployeeLoanView Implements IEmployeeLoan.View
+        Get
+            Return Me.GetView
+        End Get
+    End Property
+
+    Public ReadOnly Property RemoteID() As String Implements IEmployeeLoan.RemoteID
+        Get
+            Return "EmployeeLoan"
+        End Get
+    End Property
+
+    Private Property AlterID() As Integer
+        Get
+            Return Me.mAlterID
+        End Get
+        Set(ByVal value As Integer)
+            Me.mAlterID = value
+        End Set
+    End Property
+
+    Public Property Employee() As IEmployee Implements IEmployeeLoan.Employee
+        Get
+            Return Me.m_oEmployee
+        End Get
+        Set(ByVal Value As IEmployee)
+            AssignPropertyValue(Me.m_oEmployee, Value)
+        End Set
+    End Property
+
+    Public Property Loan() As ILoan Implements IEmployeeLoan.Loan
+        Get
+            Return Me.m_oLoan
+        End Get
+        Set(ByVal Value As ILoan)
+            AssignPropertyValue(Me.m_oLoan, Value)
+        End Set
+    End Property
+
+    Public Property ApplicationDate() As Date Implements IEmployeeLoan.ApplicationDate
+        Get
+            Return Me.m_dApplicationDate
+        End Get
+        Set(ByVal value As Date)
+            AssignPropertyValue(Me.m_dApplicationDate, value)
+        End Set
+    End Property
+
+    Public Property InterestRate() As Decimal Implements IEmployeeLoan.InterestRate
+        Get
+            Return Me.m_dInterestRate
+        End Get
+        Set(ByVal value As Decimal)
+            AssignPropertyValue(Me.m_dInterestRate, value)
+        End Set
+    End Property
+
+    Public Property LoanAmount() As Decimal Implements IEmployeeLoan.LoanAmount
+        Get
+            Return Me.m_dLoanAmount
+        End Get
+        Set(ByVal value As Decimal)
+            AssignPropertyValue(Me.m_dLoanAmount, value)
+        End Set
+    End Property
+
+    Public Property MaxCarryForwardAmount() As Decimal Implements IEmployeeLoan.MaxCarryForwardAmount
+        Get
+            Return Me.m_dMaxCarryForwardAmount
+        End Get
+        Set(ByVal value As Decimal)
+            AssignPropertyValue(Me.m_dMaxCarryForwardAmount, value)
+        End Set
+    End Property
+
+    Public Property NoOfInstallment() As Integer Implements IEmployeeLoan.NoOfInstallment
+        Get
+            Return Me.m_iNoOfInstallment
+        End Get
+        Set(ByVal value As Integer)
+            AssignPropertyValue(Me.m_iNoOfInstallment, value)
+        End Set
+    End Property
+
+    Public Property SanctionDate() As Date Implements IEmployeeLoan.SanctionDate
+        Get
+            Return Me.m_dSanctionDate
+        End Get
+        Set(ByVal value As Date)
+            AssignPropertyValue(Me.m_dSanctionDate, value)
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Stored as given. Nothing in this class derives it from LoanAmount, InterestRate or
+    ''' NoOfInstallment.
+    ''' </summary>
+    Public Property TotalAmount() As Decimal Implements IEmployeeLoan.TotalAmount
+        Get
+            Return Me.m_dTotalAmount
+        End Get
+        Set(ByVal value As Decimal)
+            AssignPropertyValue(Me.m_dTotalAmount, value)
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Returns False for every loan. It is not derived from TotalAmount, installments or any
+    ''' repayment.
+    ''' </summary>
+    Public ReadOnly Property LoanPaid() As Boolean Implements IEmployeeLoan.LoanPaid
+        Get
+            Return False
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Returns Nothing, so View is Nothing for every loan.
+    ''' </summary>
+    Protected Overrides Function GetView() As IBaseView
+        Return Nothing
+    End Function
+
+    Public Overrides Function IsValid() As Boolean
+        Return Me.InternalIsValid
+    End Function
+
+    ''' <summary>
+    ''' The base save runs only for a dirty entity whose InternalSave returns True.
+    ''' </summary>
+    Public Overrides Sub Save()
+        If bDirty = False Then Exit Sub 'if not dirty, then nothing to save
+        If Me.InternalSave Then
+            MyBase.Save()
+        End If
+    End Sub
+
+    Public Overrides Sub Delete()
+        'Since Master entities are assumed to represent reusable masters in the system, they
+        'should not be deleted easily. They are not blocked specifically. It is the onus of the
+        'client application to verify when Delete can be called or not.
+        mbSynchActionDelete = True
+    End Sub
+
+    ''' <summary>
+    ''' Returns True for every state, so validation never blocks a save.
+    ''' </summary>
+    Private Function InternalIsValid() As Boolean
+        Dim bIsValid As Boolean
+        bIsValid = True
+        Return bIsValid
+    End Function
+
+    ''' <summary>
+    ''' Order matters here. Repayment data is updated only after validation passes and before
+    ''' MyBase.Save. An invalid loan never reaches the update, and the base save runs after it.
+    ''' </summary>
+    Private Function InternalSave() As Boolean
+        If Not Me.InternalIsValid Then Return False
+
+        Me.UpdateLoanRepaymentData()
+
+        Return True
+    End Function
+
+    Private Sub UpdateLoanRepaymentData()
+    End Sub
+
+#End Region
+
+#Region " Other Private Methods "
+
+#End Region
+
+#Region " Public Methods "
+
+    ''' <summary>
+    ''' The GetXML override provides the base functionality to return the entire list as XML.
+    ''' You are required to implement the rest of the entites contribution to the XML.
+    ''' </summary>
+    ''' <returns>An XML string representing the entire contents of the list.</returns>
+    ''' <remarks></remarks>
+    Public Overrides Function GetXML() As String
+        Return MyBase.GetXML
+    End Function
+
+    ''' <summary>
+    ''' Loads the object from the passed XML string. The RemoteID property can be used to 
+    ''' verify that the XML passed belongs to the current object. The function can change
+    ''' one or more of the ID properties of the current object. This function is called
+    ''' ONLY as a result of the ConflictResolver object's invokation.
+    ''' </summary>
+    ''' <param name="xml">An XML string that represents the object.</param>
+    ''' <returns>Returns True if succesful. Throws an exception if failed.</returns>
+    ''' <remarks></remarks>
+    Public Overrides Function LoadXML(ByVal xml As String) As Boolean
+        Return MyBase.LoadXML(xml)
+    End Function
+
+#End Region
+End Class
+
+Public Class EmployeeLoanView
+    Inherits BaseMasterView
+    Implements IEmployeeLoanView
+
+
+#Region " Constructors "
+
+    Public Sub New(ByVal bLoadAllData As Boolean)
+        MyBase.New("EmployeeLoan", "EmployeeLoanID=" & enumEntityType.EmployeeLoan)
+    End Sub
+
+    Public Sub New()
+        Me.New(False)
+    End Sub
+
+    Public Sub New(ByVal sFilter As String)
+        MyBase.New("EmployeeLoan", "EmployeeLoanID=" & enumEntityType.EmployeeLoan)
+        ' Parentheses keep sFilter grouped when later conditions follow the trailing "And ".
+        ' An empty string leaves Filter unchanged.
+        If sFilter <> "" Then Me.Filter = "Where (" & sFilter & ") And "
+    End Sub
+#End Region
+
+#Region " Entity Related "
+
+    Public Function CreateEmployeeLoan() As IEmployeeLoan Implements IEmployeeLoanView.CreateEmployeeLoan
+        Return New EmployeeLoan(Me)
+    End Function
+
+    ''' <summary>
+    ''' Uses the first row. Returns Nothing unless exactly one table with at least one row comes
+    ''' back.
+    ''' </summary>
+    Public Overrides Function GetByPrimaryKey(ByVal ID As Integer) As IBaseEntity
+        Dim ds As DataSet, sSQL As String
+        sSQL = "Select * From EmployeeLoan Where EmployeeLoan.EmployeeLoanID=" & ID
+        ds = WCLcs.WCLDB.ExecuteReader(sSQL)
+        If Not ds Is Nothing Then
+            If ds.Tables.Count = 1 AndAlso ds.Tables(0).Rows.Count > 0 Then
+                Return Me.GetEntityFromDataRow(ds.Tables(0).Rows(0))
+            End If
+        End If
+        Return Nothing
+    End Function
+
+    Protected Overrides Function GetEntityFromDataRow(ByVal row As System.Data.DataRow) As IBaseEntity
+        Dim o As IEmployeeLoan
+        ' The new entity is bound to this view, then filled from the row by LoadDataRow.
+        o = New EmployeeLoan(Me)
+        o.LoadDataRow(row)
+        Return o
+    End Function
+
+#End Region
+
+End Class

@@ -1,0 +1,182 @@
+Imports System.Data.SqlClient
+Imports System.Windows.Forms
+Imports UtilityLibrary
+Imports Landevel.Winforms
+Imports Syncfusion.Windows.Forms.Grid
+Imports Syncfusion.Windows.Forms
+Friend Class frmWeeklyOff
+    Inherits BELMEVEL.Payroll.MasterBaseNew
+    Implements BELMEVEL.Payroll.IDataEntry
+    Implements BELMEVEL.Payroll.IWindowID
+    Implements BELMEVEL.Payroll.IMultiUserSecurity
+
+    Dim wOff As IWeeklyOff
+    Dim view As IWeeklyOffView
+
+    ''' <summary>
+    ''' Numbering starts at 1 because Essential Grid uses column 0 for row headers; renumbering
+    ''' shifts every lookup by column.
+    ''' </summary>
+    Private Enum ECol As Integer
+        WeekName = 1
+        IsAlternateOff = 2
+        FirstWeek = 3
+        SecondWeek = 4
+    End Enum
+
+#Region " Windows Form Designer generated code "
+
+    Public Sub New()
+        MyBase.New()
+    End Sub
+
+#End Region
+
+#Region "IDataEntry Memebers"
+
+    Public Function GetWindowID() As String Implements IWindowID.GetWindowID
+
+    End Function
+
+    Public Sub CancelEntry() Implements IDataEntry.CancelEntry
+
+    End Sub
+
+    Public Sub CreateNew() Implements IDataEntry.CreateNew
+
+    End Sub
+
+    Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
+
+    End Sub
+
+    Public Sub PrintDirect() Implements IDataEntry.PrintDirect
+
+    End Sub
+
+    Public Sub PrintPreview() Implements IDataEntry.PrintPreview
+
+    End Sub
+
+    Public Function Save() As Boolean Implements IDataEntry.Save
+
+    End Function
+
+    Public Function SaveAs() As Boolean Implements IDataEntry.SaveAs
+
+    End Function
+
+    Public Sub SynchronizeData() Implements IDataEntry.SynchronizeData
+
+    End Sub
+
+    Public Sub FeaturesChanged() Implements IDataEntry.FeaturesChanged
+
+    End Sub
+
+#Region "Other Private Procedures"
+
+    Private Function ValidateGrid(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String) As Boolean
+        Return False
+    End Function
+
+    Private Sub FormatGrid()
+
+    End Sub
+
+    Private Sub FillCombo()
+
+    End Sub
+
+    ''' <summary>
+    ''' Overrides the base handler, so base behaviour runs only if this calls MyBase.
+    ''' </summary>
+    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+    Private Sub EmptyFill()
+
+    End Sub
+
+    Private Sub RetrieveData()
+
+    End Sub
+
+    Private Sub DeleteData()
+
+    End Sub
+
+    Private Function SaveData() As Boolean
+
+
+    End Function
+
+    Private Sub SetWeeklyOffDetails()
+
+
+    End Sub
+
+    Private Sub LockDays()
+
+    End Sub
+
+    Private Sub GetSelectedWeekDays()
+
+    End Sub
+#End Region
+
+    Private Sub frmWeeklyOff_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+
+    End Sub
+    ''' <summary>
+    ''' Like the Load, ItemCheck and list Validating handlers, this has no Handles clause and runs
+    ''' only once attached with AddHandler.
+    ''' </summary>
+    Private Sub TxtName_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+
+    End Sub
+
+    ''' <summary>
+    ''' CheckState also allows Indeterminate, so callers should not treat it as a plain checked or
+    ''' unchecked flag.
+    ''' </summary>
+    Private Sub FillWeeklyOffDetailsForSpecifiedDay(ByVal IsSelected As CheckState, ByVal WeekName As String)
+
+    End Sub
+    Private Sub ChkListDays_ItemCheck(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ItemCheckEventArgs)
+
+
+    End Sub
+
+    ''' <summary>
+    ''' Setting e.Cancel to True keeps focus in the control until the value is accepted.
+    ''' </summary>
+    Private Sub ChkListDays_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+
+    End Sub
+
+    Private Sub grd_CheckBoxClick(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.Grid.GridCellClickEventArgs) Handles grd.CheckBoxClick
+
+    End Sub
+
+
+    ''' <summary>
+    ''' rowIndex, colIndex and Cancel are ByRef, so the handler's changes reach the grid that raised
+    ''' the event.
+    ''' </summary>
+    Private Sub grd_ValidateCell(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean) Handles grd.ValidateCell
+
+
+    End Sub
+
+
+    Private Sub grd_ValidateCellOnLostFocus(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer) Handles grd.ValidateCellOnLostFocus
+
+    End Sub
+
+    Public Function GetMultiUserSecurityID() As MultiUserSecurity Implements IMultiUserSecurity.GetMultiUserSecurityID
+    End Function
+#End Region
+End Class

@@ -1,0 +1,82 @@
+Imports BalloonCS
+Public Module General
+    'Collection object, which contains all company features, will be exposed as global object
+    Public CompanyFeatures As PayRollCompanyFeatures
+    Public sCurrentDateFormat As String
+
+    'For Compatibility with old code
+    Friend Const NewCode As Boolean = True
+    Friend Const MaxLength As Integer = 65
+    Friend InvalidChar As String
+    Friend invalidCharForAddress As String
+    Friend invalidCharForNumbers As String
+
+
+    Public PayRollPluginManager As PluginManager
+
+    Friend Sub Notify(ByVal title As String, ByVal message As String, ByVal ctl As Control, Optional ByVal ico As BalloonIcon = BalloonIcon.Info, Optional ByVal timeout As Integer = 3000)
+
+    End Sub
+
+    Friend Function ReturnInteger(ByVal bValue As Boolean) As Short
+        'Function to convert boolean to integer
+
+    End Function
+
+    ''' <summary>
+    ''' The high bit of the returned Short is set while the key is held, so a negative result means
+    ''' pressed.
+    ''' </summary>
+    Public Declare Function GetAsyncKeyState Lib "user32" (ByVal vKey As Integer) As Short
+    ''' <summary>
+    ''' Only one window can be locked at a time; passing 0 releases the lock.
+    ''' </summary>
+    Public Declare Function LockWindowUpdate Lib "user32" (ByVal hwndLock As Integer) As Integer
+    ''' <summary>
+    ''' The ANSI call writes into lpLCData, so pass a string already padded to cchData characters.
+    ''' </summary>
+    Declare Function GetLocaleInfo Lib "kernel32" Alias "GetLocaleInfoA" (ByVal Locale As Integer, ByVal LCType As Integer, ByVal lpLCData As String, ByVal cchData As Integer) As Integer
+
+    Friend Function gbKeyIsPressed(ByVal nVirtKeyCode As Keys) As Boolean
+
+    End Function
+
+    ''' <summary>
+    ''' ByRef lets these date routines change the caller's variables; pass copies where the
+    ''' originals must stay unchanged.
+    ''' </summary>
+    Friend Function DaysInMonth(ByRef iMonth As Short, ByRef iYear As Short) As Short
+    End Function
+    Friend Function FindDay(ByRef iFindDay As Short, ByRef iMonth As Short, ByRef iYear As Short) As Short
+    End Function
+    Friend Function FindDaysInMonth(ByRef iDayId As Short, ByRef iCurrentMonth As Short, ByRef iCurrentYear As Short, ByRef iMaxDays As Short) As Short
+    End Function
+
+    Friend Function IsBlank(ByVal strTextString As String, ByVal sMessage As String, Optional ByRef bVari As Boolean = False) As Boolean
+
+
+    End Function
+
+    Friend Sub SetDateFormat()
+
+    End Sub
+
+    Friend Function strComparison(ByRef str_Renamed As String) As String
+
+    End Function
+
+    Friend Function RecordsPresent(ByVal tableName As String, ByVal condition As String) As Boolean
+
+    End Function
+
+    Friend Function ErrorString(ByVal val As Integer) As String
+
+    End Function
+
+    Friend Function AllErrors(ByVal ErrorMessages As ArrayList) As String
+
+    End Function
+    Friend Function AllErrors(ByVal ErrorMessages As List(Of String)) As String
+
+    End Function
+End Module

@@ -1,0 +1,2 @@
+Partial Class GratuitySummaryDataset
+End Class

@@ -1,0 +1,19 @@
+Imports System.ComponentModel
+Imports System.Data.OleDb
+
+
+''' <summary>
+''' Child row of an employee class detail that names one head by HeadID and HeadType.
+''' </summary>
+Public Interface IEmployeeClassList
+    Inherits BELMEVEL.Payroll.IBaseChildEntity
+
+#Region " Properties "
+
+    Property HeadID() As Integer
+    Property HeadType() As Enums.eEmployeeClassListHeadType
+    ReadOnly Property View() As IEmployeeClassListView
+
+#End Region
+
+End Interface

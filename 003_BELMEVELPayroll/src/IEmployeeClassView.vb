@@ -1,0 +1,16 @@
+Imports System.Data.OleDb
+
+
+''' <summary>
+''' Master view over employee classes. CreateEmployeeClass is its factory for new entities.
+''' </summary>
+Public Interface IEmployeeClassView
+    Inherits BELMEVEL.Payroll.IBaseMasterView
+
+#Region " Methods "
+
+    Function CreateEmployeeClass() As IEmployeeClass
+
+#End Region
+
+End Interface

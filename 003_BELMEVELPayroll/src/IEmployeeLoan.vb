@@ -1,0 +1,36 @@
+#Region " Imports "
+
+Imports System.ComponentModel
+Imports System.Data.OleDb
+
+#End Region
+#Region " IEmployeeLoan "
+
+''' <summary>
+''' Contract for a loan granted to one employee. Employee and Loan hold the related entities, not
+''' their keys.
+''' </summary>
+Public Interface IEmployeeLoan
+    Inherits BELMEVEL.Payroll.IBaseMasterEntity
+#Region " Properties "
+
+    Property Employee() As IEmployee
+    Property Loan() As ILoan
+    Property ApplicationDate() As DateTime
+    Property SanctionDate() As DateTime
+    Property LoanAmount() As Decimal
+    Property InterestRate() As Decimal
+    Property NoOfInstallment() As Integer
+    Property MaxCarryForwardAmount() As Decimal
+    Property TotalAmount() As Decimal
+    ''' <summary>
+    ''' LoanPaid is read-only, so callers cannot set it through this interface.
+    ''' </summary>
+    ReadOnly Property LoanPaid() As Boolean
+    ReadOnly Property RemoteID() As String
+    ReadOnly Property View() As IEmployeeLoanView
+#End Region
+
+End Interface
+
+#End Region

@@ -1,0 +1,18 @@
+Imports System.Data.OleDb
+
+Imports BELMEVEL.BaseMasterView
+
+
+''' <summary>
+''' Master view over grades. CreateGrade is its factory for new entities.
+''' </summary>
+Public Interface IGradeView
+    Inherits BELMEVEL.Payroll.IBaseMasterView
+
+#Region " Methods "
+
+    Function CreateGrade() As IGrade
+
+#End Region
+
+End Interface

@@ -1,0 +1,13 @@
+''' <summary>
+''' Master view over leave types. CreateLeave is its factory for new entities.
+''' </summary>
+Public Interface ILeaveView
+    Inherits BELMEVEL.Payroll.IBaseMasterView
+
+#Region " Methods "
+
+    Function CreateLeave() As ILeave
+
+#End Region
+
+End Interface

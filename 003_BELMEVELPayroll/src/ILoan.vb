@@ -1,0 +1,31 @@
+#Region " Imports "
+
+Imports System.ComponentModel
+Imports System.Data.OleDb
+
+#End Region
+#Region " ILoan "
+
+''' <summary>
+''' Contract for a loan type named by LoanName. IEmployeeLoan refers to it through Loan.
+''' </summary>
+Public Interface ILoan
+    Inherits BELMEVEL.Payroll.IBaseMasterEntity
+
+#Region " Properties "
+    Property LoanName() As String
+    ReadOnly Property RemoteID() As String
+
+#End Region
+
+#Region " Methods "
+
+    Sub SaveAs(ByVal newName As String)
+
+#End Region
+
+    ReadOnly Property View() As ILoanView
+
+End Interface
+
+#End Region

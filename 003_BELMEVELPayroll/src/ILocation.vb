@@ -1,0 +1,29 @@
+Imports System.ComponentModel
+Imports System.Data.OleDb
+
+
+''' <summary>
+''' Contract for a named location master, referenced by IEmployee and IFormulaDetails.
+''' </summary>
+Public Interface ILocation
+    Inherits BELMEVEL.Payroll.IBaseMasterEntity
+
+
+#Region " Properties "
+
+    Property Name() As String
+
+
+    ReadOnly Property RemoteID() As String
+
+    ReadOnly Property View() As ILocationView
+
+#End Region
+
+#Region " Methods "
+
+    Sub SaveAs(ByVal newName As String)
+
+#End Region
+
+End Interface

@@ -1,0 +1,16 @@
+Imports System.Data.OleDb
+
+
+''' <summary>
+''' Master view over payroll categories. CreateCategory is its factory for new entities.
+''' </summary>
+Public Interface IPayRollCategoryView
+    Inherits BELMEVEL.Payroll.IBaseMasterView
+
+#Region " Methods "
+
+    Function CreateCategory() As IPayRollCategory
+
+#End Region
+
+End Interface

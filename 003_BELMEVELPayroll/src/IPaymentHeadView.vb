@@ -1,0 +1,17 @@
+Imports System.Data.OleDb
+Imports BELMEVEL.BaseMasterView
+
+
+''' <summary>
+''' Master view over payment heads. CreatePaymentHeads is its factory for new entities.
+''' </summary>
+Public Interface IPaymentHeadView
+    Inherits BELMEVEL.Payroll.IBaseMasterView
+
+#Region " Methods "
+
+    Function CreatePaymentHeads() As IPaymentHead
+
+#End Region
+
+End Interface

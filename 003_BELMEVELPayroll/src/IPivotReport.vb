@@ -1,0 +1,12 @@
+''' <summary>
+''' Pivot report contract. LayoutData takes the grid as Object, so no grid type is bound here.
+''' </summary>
+Public Interface IPivotReport
+    Inherits ISmartList
+
+    Function GetData() As DataTable
+    Sub LayoutData(ByVal PivotGridControl As Object, ByVal view As String)
+
+    Property Options() As IReportOptions
+
+End Interface

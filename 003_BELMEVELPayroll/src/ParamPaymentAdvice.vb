@@ -1,0 +1,110 @@
+Imports VS = DRADEREL.VSCenter
+''' -----------------------------------------------------------------------------
+''' Project	 : BELMEVEL.Payroll
+''' Class	 : ParamPaymentAdvice
+''' 
+''' -----------------------------------------------------------------------------
+''' <summary>
+''' Options class to store the code for the PaymentAdvice Report.
+''' </summary>
+''' <remarks>
+''' </remarks>
+''' -----------------------------------------------------------------------------
+
+Public Class ParamPaymentAdvice : Implements IParamPaymentAdvice
+
+#Region "Private Variables..."
+    ''' <summary>
+    ''' Unlike the other option classes this one does not inherit ReportOptions, so it carries only
+    ''' what IParamPaymentAdvice declares. Integer IDs hold 0 until assigned.
+    ''' </summary>
+    Private mEmployeeClassID As Integer
+    Private mEmployeeID As Integer
+    ''' <summary>
+    ''' Date fields hold Date.MinValue until assigned.
+    ''' </summary>
+    Private mEndDate As Date
+    ''' <summary>
+    ''' PrintFrom and PrintTo form a second range, kept apart from StartDate and EndDate; nothing in
+    ''' this class links the two ranges or orders either pair.
+    ''' </summary>
+    Private mPrintFrom As Date
+    Private mPrintTo As Date
+    Private mStartDate As Date
+    Private mBankLedgerID As Integer
+#End Region
+
+#Region "Funcations and variables related to IParamPaymentadvice"
+    Public Property EmployeeClassID() As Integer Implements IParamPaymentAdvice.EmployeeClassID
+        Get
+
+        End Get
+        Set(ByVal value As Integer)
+
+        End Set
+    End Property
+    Public Property EmployeeID() As Integer Implements IParamPaymentAdvice.EmployeeID
+        Get
+
+        End Get
+        Set(ByVal value As Integer)
+
+        End Set
+    End Property
+    Public Property EndDate() As Date Implements IParamPaymentAdvice.EndDate
+        Get
+
+        End Get
+        Set(ByVal value As Date)
+
+        End Set
+    End Property
+    Public Property PrintFrom() As Date Implements IParamPaymentAdvice.PrintFrom
+        Get
+
+        End Get
+        Set(ByVal value As Date)
+
+        End Set
+    End Property
+    Public Property PrintTo() As Date Implements IParamPaymentAdvice.PrintTo
+        Get
+
+        End Get
+        Set(ByVal value As Date)
+
+        End Set
+    End Property
+    Public Property StartDate() As Date Implements IParamPaymentAdvice.StartDate
+        Get
+
+        End Get
+        Set(ByVal value As Date)
+
+        End Set
+    End Property
+    Public Property BankLedgerID() As Integer Implements IParamPaymentAdvice.BankLedgerID
+        Get
+
+        End Get
+        Set(ByVal value As Integer)
+
+        End Set
+    End Property
+#End Region
+
+#Region "Public Methods..."
+    Public Sub New()
+
+    End Sub
+    ''' <summary>
+    ''' Reset is Private, so callers can reach it only through an IParamPaymentAdvice reference.
+    ''' </summary>
+    Private Sub IParamPaymentAdvice_Reset() Implements IParamPaymentAdvice.Reset
+
+
+    End Sub
+
+#End Region
+
+End Class

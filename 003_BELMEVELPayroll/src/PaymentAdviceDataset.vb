@@ -1,0 +1,2 @@
+Partial Class PaymentAdviceDataset
+End Class

@@ -1,0 +1,46 @@
+Imports BELMEVEL.DAL
+Imports BELMEVEL.BLL.VisaExpiry
+Imports BELMEVEL.REPORT.Payroll
+
+Public Class VisaExpiryReport
+    Implements IReport
+
+    ''' <summary>
+    ''' Options accepts any IReportOptions but stores it as IParamExpatReports. A value of another
+    ''' type throws InvalidCastException when it is set.
+    ''' </summary>
+    Private mDisplayOptions As IParamExpatReports
+    ''' <summary>
+    ''' Options must be set first; otherwise Nothing is passed to VisaExpiryReport.
+    ''' </summary>
+    Public Function GetReport() As System.Data.DataSet Implements IReport.GetReport
+        Dim MyData As New DAL.ParamExpatReports
+        Return MyData.VisaExpiryReport(mDisplayOptions)
+    End Function
+
+    Public Property Options() As IReportOptions
+        Get
+            Return Me.mDisplayOptions
+        End Get
+        Set(ByVal Value As IReportOptions)
+            mDisplayOptions = Value
+        End Set
+    End Property
+
+    Public Function GetViewsList() As System.Collections.IList Implements IReport.GetViewsList
+        Return Nothing
+    End Function
+
+    Public Function Name() As String Implements IReport.Name
+        Return "Visa Expiry Report"
+    End Function
+
+    Public Function Section() As String Implements IReport.Section
+        Return "Immigration"
+    End Function
+
+    Public Function UniqueIdentifier() As String Implements IReport.UniqueIdentifier
+        ' This is the report's unique identifier, so no other IReport may return the same value.
+        Return "TIENG0014"
+    End Function
+End Class

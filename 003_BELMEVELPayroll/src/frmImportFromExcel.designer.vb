@@ -1,0 +1,28 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmImportFromExcel
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+         
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        
+    End Sub
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents btnImport As Landevel.UI.XpButton2
+    Friend WithEvents btnClose As Landevel.UI.XpButton2
+    Friend WithEvents pBar As DevExpress.XtraEditors.ProgressBarControl
+    Friend WithEvents txtPath As Landevel.UI.XpTextBox2
+    Friend WithEvents btnBrowse As Landevel.UI.XpButton2
+    Friend WithEvents lblRecords As System.Windows.Forms.Label
+End Class

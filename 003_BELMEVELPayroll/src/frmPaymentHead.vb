@@ -1,0 +1,223 @@
+Imports CoreObjects.Payroll
+Imports Syncfusion
+
+Partial Friend Class frmPaymentHead
+    Inherits MasterBaseNew
+    Implements IDataEntry
+    Implements IWindowID
+    Implements IMultiUserSecurity
+
+#Region " Windows Form Designer generated code "
+
+    ''' <summary>
+    ''' The head type is stored only after InitializeComponent has run, and the form keeps it for
+    ''' its whole life.
+    ''' </summary>
+    Public Sub New(ByVal paymentHead As Enums.ePaymentHeadType)
+        MyBase.New()
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+        headType = paymentHead
+        ' Add any initialization after the InitializeComponent() call
+    End Sub
+
+#End Region
+
+
+    Private headType As Enums.ePaymentHeadType
+    Private view As IPaymentHeadView
+
+
+#Region "IWindowID"
+    Public Function GetWindowID() As String Implements IWindowID.GetWindowID
+        Return Common.VIEW_PAYMENT_HEAD
+    End Function
+#End Region
+
+#Region "IDataEntry"
+    Public Sub CancelEntry() Implements IDataEntry.CancelEntry
+        ReportError.ClearErrorMessage()
+
+        ' The handler is detached while the saved category is reselected. Otherwise the index
+        ' change would call RetrieveData through cmbUnderView_SelectedIndexChanged, and
+        ' RetrieveData would then run a second time below. It must be reattached after the reload
+        ' so that later user picks still reload.
+        RemoveHandler cmbUnderView.SelectedIndexChanged, AddressOf cmbUnderView_SelectedIndexChanged
+        cmbUnderView.SelectedIndex = cmbUnderView.FindString(currentCategory)
+        fillGridFilterDropDown(cmbUnderView.SelectedValue)
+        RetrieveData()
+        AddHandler cmbUnderView.SelectedIndexChanged, AddressOf cmbUnderView_SelectedIndexChanged
+
+        ' The flag is reset only when it is set, so a clean form is left untouched.
+        If isDataDirty Then
+            SetDirtyFlag(False)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The dirty flag is cleared last, so the blank form starts clean whatever the steps before it
+    ''' flagged.
+    ''' </summary>
+    Public Sub CreateNew() Implements IDataEntry.CreateNew
+        ReportError.ClearErrorMessage()
+        clearControls()
+        EmptyFill()
+        Status = FormStatus.Add
+        Me.txtHeadName.Focus()
+        SetDirtyFlag(False)
+    End Sub
+
+    Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
+        ReportError.ClearErrorMessage()
+        DeleteData()
+        ' After a delete, the form is reset through the same path as the New button.
+        newToolStripButton_Click(Nothing, System.EventArgs.Empty)
+    End Sub
+
+    Public Sub PrintDirect() Implements IDataEntry.PrintDirect
+
+    End Sub
+
+    Public Sub PrintPreview() Implements IDataEntry.PrintPreview
+
+    End Sub
+
+    Public Function Save() As Boolean Implements IDataEntry.Save
+        ReportError.ClearErrorMessage()
+        If validateData() Then
+            ' The category is recorded before saving so that the cancelEntry call after the save
+            ' reselects it. True is returned only when both validation and SaveData succeed.
+            currentCategory = cmbUnderView.Text
+            If SaveData() Then
+                cancelEntry()
+                Return True
+            End If
+        End If
+        Return False
+    End Function
+
+    Public Function SaveAs() As Boolean Implements IDataEntry.SaveAs
+
+    End Function
+
+    Public Sub SynchronizeData() Implements IDataEntry.SynchronizeData
+
+    End Sub
+
+    Public Sub FeaturesChanged() Implements IDataEntry.FeaturesChanged
+        ReportError.ClearErrorMessage()
+        ModifySettings()
+    End Sub
+#End Region
+
+
+    Private Sub FillCombo()
+
+    End Sub
+
+    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        RetrieveData()
+    End Sub
+
+#Region "Code for Empty  Data"
+    Private Sub EmptyFill()
+
+    End Sub
+#End Region
+
+#Region "Entities to Database"
+    ''' <summary>
+    ''' Saves data in the view object to the database
+    ''' </summary>
+    ''' <returns></returns>
+    ''' <remarks></remarks>
+    Private Function SaveData() As Boolean
+        View.Save()
+
+    End Function
+
+    Private Function SaveAsData(ByVal newName As String) As Boolean
+
+    End Function
+
+    Private Sub DeleteData()
+
+    End Sub
+
+    Private Sub RetrieveData()
+
+    End Sub
+
+#End Region
+
+
+    ''' <summary>
+    ''' The picklists are built before the category text is read, and that text becomes the category
+    ''' later restored by CancelEntry.
+    ''' </summary>
+    Private Sub frmPaymentHead_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        Me.Status = FormStatus.Add
+        Landevel.UI.BuildPicklists(Me)
+        currentCategory = cmbUnderView.Text
+        Me.fillGridFilterDropDown(cmbUnderView.SelectedValue)
+        RetrieveData()
+        VisibleSettings()
+        SetDirtyFlag(False)
+    End Sub
+
+    Private Sub chkTax_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+    Private Sub chkPrintable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+    Private Sub txtHeadName_Validating(ByVal eventSender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+
+    End Sub
+
+    Private Sub txtPrintName_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs)
+
+    End Sub
+
+    Private Sub txtAbbr_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+
+    End Sub
+
+    Private Sub chkBlocked_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+
+    End Sub
+
+    Private Sub ChkEsic_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+
+    End Sub
+
+    Private Sub ChkPf_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+
+    End Sub
+
+    Private Sub chkPrintable_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+
+    End Sub
+
+    Private Sub chkUseForGratuity_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+
+    End Sub
+
+    Private Sub cmbSign_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+
+    End Sub
+
+    Private Sub txtTax_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+
+    End Sub
+
+#Region "IMultiUserSecurity"
+
+    Public Function GetMultiUserSecurityID() As Landevel.MultiUserSecurity Implements Landevel.IMultiUserSecurity.GetMultiUserSecurityID
+        Return CoreObjects.Enums.Security.TypeMaster
+    End Function
+#End Region
+
+End Class

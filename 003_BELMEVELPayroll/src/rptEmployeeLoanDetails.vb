@@ -1,0 +1,41 @@
+''' <summary>
+''' Friend, so only code in this assembly can create the report; other code reaches it through
+''' IReport.
+''' </summary>
+Friend Class rptEmployeeLoanDetails
+    Implements IReport
+    Private mDisplayOptions As IParamGeneral
+    Dim MastersReport As Boolean
+    ''' <summary>
+    ''' MastersReport is optional and defaults to True, so New() behaves the same as New(True).
+    ''' </summary>
+    Sub New(Optional ByVal MastersReport As Boolean = True)
+    End Sub
+
+    ''' <summary>
+    ''' Options has no Implements clause, so callers must hold the concrete class to reach it; it is
+    ''' not on IReport.
+    ''' </summary>
+    Public Property Options() As IReportOptions
+        Get
+        End Get
+        Set(ByVal value As IReportOptions)
+        End Set
+    End Property
+
+    Public Function GetReport() As System.Data.DataSet Implements IReport.GetReport
+    End Function
+
+    Public Function GetViewsList() As System.Collections.IList Implements IReport.GetViewsList
+    End Function
+
+    Public Function Name() As String Implements IReport.Name
+    End Function
+
+    Public Function Section() As String Implements IReport.Section
+    End Function
+
+    Public Function UniqueIdentifier() As String Implements IReport.UniqueIdentifier
+
+    End Function
+End Class

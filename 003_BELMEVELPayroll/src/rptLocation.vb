@@ -1,0 +1,38 @@
+''' <summary>
+''' Friend, so only code in this assembly can create the report; other code reaches it through
+''' IReport.
+''' </summary>
+Friend Class rptLocation
+    Implements IReport
+    Private mDisplayOptions As IParamGeneral
+
+    Public Sub New()
+    End Sub
+
+    ''' <summary>
+    ''' Options is not part of IReport, so it is reachable only through the concrete class.
+    ''' </summary>
+    Public Property Options() As IReportOptions
+        Get
+        End Get
+        Set(ByVal value As IReportOptions)
+        End Set
+    End Property
+
+    Public Function GetReport() As System.Data.DataSet Implements IReport.GetReport
+    End Function
+
+    Public Function GetViewsList() As System.Collections.IList Implements IReport.GetViewsList
+    End Function
+
+    Public Function Name() As String Implements IReport.Name
+    End Function
+
+    Public Function Section() As String Implements IReport.Section
+    End Function
+
+    Public Function UniqueIdentifier() As String Implements IReport.UniqueIdentifier
+
+    End Function
+
+End Class

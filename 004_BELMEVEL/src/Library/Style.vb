@@ -1,0 +1,114 @@
+Imports System.Runtime.InteropServices
+
+Namespace Library
+Public Class Style
+
+    Private Declare Function ntGetLocaleInfo Lib "kernel32" Alias "GetLocaleInfoA" (ByVal Locale As Integer, _
+        ByVal LCType As Integer, ByVal lpLCData As String, ByVal cchData As Integer) As Integer
+    Private Declare Function GetLastError Lib "kernel32" () As Integer
+    Private Declare Function GetCurrencyFormat Lib "kernel32" Alias "GetCurrencyFormatA" (ByVal Locale As Integer, _
+    ByVal dwFlags As Integer, ByVal lpValue As String, ByRef lpFormat As CURRENCYFMT, ByVal lpCurrencyStr As String, _
+    ByVal cchCurrency As Integer) As Integer
+    ' Some constants and struct needed for the above API calls
+    Private Const LOCALE_USER_DEFAULT As Integer = &H400
+
+    ''' <summary>
+    ''' Passed ByRef to GetCurrencyFormatA, so field order and types must stay as in the Win32
+    ''' CURRENCYFMT.
+    ''' </summary>
+    Private Structure CURRENCYFMT
+        Dim NumDigits As Integer            '  number of fractional    digits 
+        Dim LeadingZero As Integer          '  leading zeros for    decimal fields 
+        Dim Grouping As Integer             '  group size left    of decimal 
+        Dim lpDecimalSep As String          '  ptr to decimal    separator 
+        Dim lpThousandSep As String         '  ptr to thousand    separator 
+        Dim NegativeOrder As Integer 'negative currency    mode 
+        Dim PositiveOrder As Integer '   positive currency    mode 
+        Dim lpCurrencySymbol As String      '  ptr to currency    symbol 
+    End Structure
+    ''' <summary>
+    ''' Read from the user's locale on every access; nothing is cached.
+    ''' </summary>
+    Public Shared ReadOnly Property DateFormat() As String
+        Get
+            Return GetLocaleDateFormat()
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' DebuggerHidden stops the debugger from stepping into or breaking inside these members.
+    ''' </summary>
+    <DebuggerHidden()> _
+    Public Shared Function Format(ByVal dt As Date) As String
+        Return Format(CDate(dt), DateFormat)
+    End Function
+
+    <DebuggerHidden()> _
+    Public Shared Function FormatDateForSQL(ByVal dt As Date) As String
+        ' Defaults to the SQL Server form.
+        Return FormatDateForSQL(dt, True)
+    End Function
+    <DebuggerHidden()> _
+    Public Shared Function FormatDateForSQL(ByVal dt As Date, ByVal IsSQLServer As Boolean) As String
+        Dim [cDate] As String
+
+        ' DateFormat needs at least 3 characters here and 6 in this branch, or Substring throws.
+        If InList(DateFormat.Substring(0, 3).ToLower, "dd.", "mm.") Then
+            [cDate] = Format(DateFormat.Substring(0, 3) & DateFormat.Substring(3, 3) & DateFormat.Substring(0, 3) & DateFormat.Substring(6))
+        Else
+            [cDate] = DateFormat
+        End If
+        Dim cSQLDate As String
+        cSQLDate = Format(dt, [cDate])
+        ' {d ...} is the ODBC date escape; the other branch uses the "#...#" literal form.
+        If IsSQLServer Then
+            Return "{d " & Quote(cSQLDate) & "}"
+        Else
+            Return "#" & cSQLDate & "#"
+        End If
+    End Function
+
+    <DebuggerHidden()> _
+    Public Shared Function FormatDateForSQLWithTime(ByVal dt As Date) As String
+        Dim [cDate] As String
+
+        If InList(DateFormat.Substring(0, 3).ToLower, "dd.", "mm.") Then
+            [cDate] = Format(New Date(dt.Year, dt.Month, dt.Day))
+        Else
+            [cDate] = DateFormat
+        End If
+        Return "{ts " & Quote(Format(dt, "yyyy-MM-dd HH:mm:ss")) & "}"
+    End Function
+    <DebuggerHidden()> _
+    Public Shared Function FormatTimeForSQL(ByVal dt As Date) As String
+        ' A fixed 24-hour pattern, so 3:05:09 PM gives 15:05:09.
+        Return "{t " & Quote(Format(dt, "HH:mm:ss")) & "}"
+    End Function
+
+    <DebuggerHidden()> _
+        Private Shared Function GetLocaleDateFormat() As String
+        Dim sFormat As String
+        Dim i As Integer
+        Dim nSuccess As Integer
+
+        sFormat = Space(256)
+        ' A 256-character buffer. The API returns 0 on failure, in which case the fixed fallback
+        ' pattern is used.
+        nSuccess = ntGetLocaleInfo(LOCALE_USER_DEFAULT, &H20, sFormat, 256)
+        If nSuccess = 0 Then Return "gg.mm.dd"
+        ' The returned text ends in Chr(0); only what precedes it is kept.
+        i = At(Chr(0), sFormat)
+        Return Left(sFormat, i - 1)
+    End Function
+
+    ''' <summary>
+    ''' Passes every argument to FormatCurrency; two decimal places by default.
+    ''' </summary>
+    Public Shared Function Format(ByVal Value As Object, _
+        Optional ByVal sSymbol As String = "", Optional ByVal iDecimalPlaces As Integer = 2, _
+Optional ByVal sSuffix As String = "", Optional ByVal bAddDrCr As Boolean = False, Optional ByVal bSpaceBetweenAmountAndSymbol As Boolean = False, Optional ByVal bIsMillion As Boolean = False) As String
+        Return FormatCurrency(Value, sSymbol, iDecimalPlaces, sSuffix, bAddDrCr, bSpaceBetweenAmountAndSymbol, bIsMillion)
+    End Function
+
+End Class
+End Namespace

@@ -1,0 +1,218 @@
+Imports System.Data.Odbc
+Imports System.Data.SqlClient
+Imports System.Data.OleDb
+Imports System.Text.RegularExpressions
+
+
+''' <summary>
+''' Voucher numbering helper. It implements IDisposable so it can be used in a Using block.
+''' </summary>
+Public Class NumberingVoucher
+    Implements IDisposable
+
+#Region "DB Connection"
+
+    Private cnOLE As OleDbConnection
+    Private cnSQL As SqlConnection
+    Private mConnectionString As String
+    Private mIsSQLServer As Boolean
+
+    Public Sub New()
+    End Sub
+
+    Public Sub New(ByVal TargetConnectionString As String, Optional ByVal IsSQL As Boolean = False)
+    End Sub
+
+    Private Property ConnectionString() As String
+        Get
+            ' Both branches return CurrentCompany.GetConnectionString, so a value passed to the
+            ' setter does not change what is read.
+            If IsSQLServer = False Then
+                Return CurrentCompany.GetConnectionString
+            Else
+                Return CurrentCompany.GetConnectionString
+            End If
+
+        End Get
+        Set(ByVal value As String)
+            mConnectionString = value
+        End Set
+    End Property
+
+    Private Property IsSQLServer() As Boolean
+        Get
+        End Get
+        Set(ByVal value As Boolean)
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Strips a Provider=... clause that starts the string or follows a ';', up to and including
+    ''' the next ';' or the end, ignoring case. "Provider=P;Data Source=d;" gives "Data Source=d;",
+    ''' and "Data Source=d;Provider=P" gives "Data Source=d;". A key such as "MyProvider=" is kept
+    ''' because the lookbehind needs the start or a ';' right before it. A provider value holding a
+    ''' ';' is cut at that ';'.
+    ''' </summary>
+    Private Function RemoveProvider(ByVal connectionString As String) As String
+        ' Removes the Provider part from the connection string
+        ' strip out "Provider" clause from connection string
+        Dim tmpConnStr As String
+        Dim exp As String
+        ' build regular expression used to strip provider from connection string
+        exp = "((?<=^)|(?<=;))\s*" + "Provider" + "\s*=.*?(;|$)"
+        ' strip out "Provider" clause from connection string
+        tmpConnStr = Regex.Replace(connectionString, exp, "", RegexOptions.IgnoreCase)
+
+        Return tmpConnStr
+    End Function
+#End Region
+
+#Region "Sub for Renumber the Vouchers...! New Version "
+
+    Public Sub ReNumberVoucherWhenVoucherDeleted(ByVal vouchersID As Integer)
+        'This method should work only when user deletes voucher.
+    End Sub
+
+    Public Sub ReNumberVoucherWhenVoucherInsert(ByVal vouchersID As Integer)
+        'This method should work only when user is Inserting voucher.
+
+        'call this method when user is inserting new voucher
+        'ie : in Voucher base form set suitable voucher date and vouchertype after the SetFormLanguage method.
+    End Sub
+
+    Private Function setNewlyInsertedVoucherNumber(ByVal vouchersID As Integer) As Decimal
+        'This method is going to reset the Voucher Number only in vouchers table for every vouchertypeID.
+        '           - This should be suitable for now.
+
+    End Function
+#End Region
+
+#Region "SetPrefixPadleftSuffix for Reset Voucher Number and Her Ex_Voucher Number"
+
+    'To Reset the Voucher Number when Payroll Scheduler is ON
+    Public Sub setPrefixPadleftSuffixAndVoucherNumbers(Optional ByVal iVoucherTypeID As Integer = 0)
+    End Sub
+   
+    Private Function DataExist(ByVal VoucherTypeID As Integer) As Boolean
+    End Function
+
+    Public Sub setPrefixPadleftSuffix(Optional ByVal iVoucherTypeID As Integer = 0)
+    End Sub
+
+#Region "resetVoucherNumberDetails while Performing Transaction"
+
+    Public Sub resetVoucherNumberDetailsWhileImport()
+        '    ' Sets Voucher Number Details after Export Operation  --- after Voucher Export into other RENTALLY.
+    End Sub
+
+    ''' <summary>
+    ''' Obsolete makes any call to this method raise a compiler warning.
+    ''' </summary>
+    <Obsolete()> _
+    Private Sub resetVoucherNumberDetailsWhileImportOLD_VoucherNumberchange()
+
+    End Sub
+#End Region
+
+
+#End Region
+
+#Region "SetPrefixPadleftSuffix for Updating Database"
+
+    Public Sub setPrefixPadleftSuffixWhileUpdatingDatabase(Optional ByVal iVoucherTypeID As Integer = 0)
+    End Sub
+
+#End Region
+
+
+#Region "private Method which Opens Recordset of the given query and returns the DataTable"
+
+    Private Function getDatatable(ByVal sSQL As String) As DataTable
+
+        Dim wdtDatatable As DataTable
+        Try
+        
+        Catch ex As Exception
+        End Try
+
+
+        Return wdtDatatable
+    End Function
+
+#End Region
+
+    Private Sub ExecuteNonQuery(ByVal queryString As String)
+
+    End Sub
+    Private Function ExecuteScalar(ByVal queryString As String) As Object
+
+    End Function
+
+    ''' <summary>
+    ''' To Get New Voucher Number Of  VoucherType ID and Voucher Date
+    ''' </summary>
+    ''' <param name="VoucherDate"></param>
+    ''' <param name="VoucherTypeID"></param>
+    ''' <returns></returns>
+    ''' <remarks></remarks>
+    Public Overloads Shared Function GetNewVoucherNumber(ByVal VoucherDate As Date, ByVal VoucherTypeID As Integer) As String
+
+    End Function 'GetNewVoucherNumber
+
+    ''' <summary>
+    ''' To Get Voucher Number Of Particular VoucherType , Voucher Date and Voucher ID
+    ''' </summary>
+    ''' <param name="VoucherDate"></param>
+    ''' <param name="VoucherTypeID"></param>
+    ''' <param name="VoucherID"></param>
+    ''' <returns></returns>
+    ''' <remarks></remarks>
+    Public Overloads Shared Function GetNewVoucherNumber(ByVal VoucherDate As Date, ByVal VoucherTypeID As Integer, ByVal VoucherID As Integer) As String
+    End Function 'GetNewVoucherNumber
+
+    Public Overloads Shared Function GetNewVoucherNumber(ByVal VoucherDate As Date, ByVal VoucherTypeID As Integer, ByVal VoucherID As Integer, ByVal editModeVoucherDate As Date) As String
+    End Function
+
+    ''' <summary>
+    ''' VoucherID defaults to -1. editModeVoucherDate defaults to Nothing, which for a Date is
+    ''' Date.MinValue rather than a null.
+    ''' </summary>
+    Private Shared Function GetVoucherNumber(ByVal VoucherDate As Date, ByVal VoucherTypeID As Integer, Optional ByVal VoucherID As Integer = -1, Optional ByVal editModeVoucherDate As Date = Nothing) As String
+    End Function 'GetVoucherNumber
+
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        
+    End Sub
+
+    ''' <summary>
+    ''' GetVoucherNumberSingleUser
+    ''' </summary>
+    ''' <param name="VoucherDate"></param>
+    ''' <param name="VoucherTypeID"></param>
+    ''' <param name="PreviousVoucherDate"></param>
+    ''' <returns></returns>
+    ''' <remarks></remarks>
+    Private Function IsLastVoucherForSingleUser(ByVal VoucherDate As Date, ByVal VoucherTypeID As Integer, ByVal PreviousVoucherDate As Date) As Boolean
+
+        Dim strDate As String
+      
+    End Function
+
+
+    ''' <summary>
+    ''' Get Last Voucher No For single user
+    ''' </summary>
+    ''' <param name="VoucherTypeID"></param>
+    ''' <returns></returns>
+    ''' <remarks></remarks>
+    Private Function GetLastVoucherNumberForVoucherType(ByVal VoucherTypeID As Integer) As Integer
+
+    End Function
+
+
+    Private Function GetLastSavedVoucherIDForVoucherDate(ByVal voucherDate As Date, ByVal VoucherTypeID As Integer) As Integer
+    End Function
+
+    
+End Class

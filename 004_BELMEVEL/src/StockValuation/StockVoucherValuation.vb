@@ -1,0 +1,392 @@
+Imports System.ComponentModel
+Imports BELMEVEL.StockValuation
+Imports BELMEVEL.Reports.Collection
+Imports Syncfusion.Grouping
+
+Namespace StockValuation
+Public Class ValuationHelper
+
+    ''' <summary>
+    ''' Each returned row must hold row ID, guid, stock item ID, godown ID and batch name in that
+    ''' column order, because they are passed by position.
+    ''' </summary>
+    Friend Shared Sub CalculateInvalidatedStockValuation()
+        '' must invalidated stock variables get their strock valuation calculated here
+
+        Dim sResult As String = mDBQ.ExecuteDataSet(mDBQ.GetInvalidatedStockValuation)
+        Dim ds As Data.DataSet = mDBQ.Data
+        ' An error result stops the run before any row is processed.
+        If sResult = Constants.CStrE Then Throw New System.Exception(sResult)
+        For Each dr As Data.DataRow In ds.Tables(0).Rows
+            ' Columns are converted to the parameter types on the call. A DBNull in any column
+            ' fails that conversion.
+            CalculateStockValuation(dr.Item(0), dr.Item(1), dr.Item(2), dr.Item(3), dr.Item(4))
+        Next
+    End Sub
+    Private Shared Sub CalculateStockValuation(ByVal rowID As Int32, ByVal guid As String, ByVal stockItemID As Int32, ByVal godownID As Int32, ByVal batchName As String)
+
+        Dim stockValuation As StockDetails
+        ' Call quick update on that row/guid
+        If mDBQ.UpdateInvalidatedStockValuation(rowID, guid, Constants.releaseInvalidationFlag) = Constants.CStrE Then
+            Throw New Exception("Failed to release invalidation flag: " & mDBQ.Errstr)
+        End If
+
+        ' calculate stock valuation
+        Dim criteria As String = "(StockItemID = " & stockItemID & " OR ParentStockItemID = " & stockItemID & ") AND GodownID = " & godownID
+        stockValuation = GetStockValuationDetails(criteria, UtilityLibrary.GetCompanyValuationMethod())
+        ' When no details come back, tblStockItems is left unchanged.
+        If stockValuation IsNot Nothing Then
+            Dim sixResult As String = mDBQ.ExecuteNonQuery("Update COMPANY..tblStockItems SET PurchaseRate = '" & stockValuation.ConsumptionRate & "', ClosingValue = '" & stockValuation.ClosingValue & "' WHERE StockItemID = " & stockItemID)
+            If sixResult = "E" Then Throw New Exception("Failed to update stock value of Stock Item ID: " & stockItemID)
+        End If
+
+    End Sub
+    Public Shared Sub CalculateStockValuation(ByVal stockItemID As Int32, ByVal godownID As Int32, ByVal batchName As String)
+
+        ' Doubles single quotes so the name fits inside the SQL literal, e.g. A'1 becomes A''1.
+        Dim safeBatchName As String = Replace(batchName, "'", "''")
+        Dim criteria As String = "(StockItemID = " & stockItemID & " OR ParentStockItemID = " & stockItemID & ") AND GodownID = " & godownID & " AND (BatchName = '" & safeBatchName & "' OR ParentBatchName = '" & safeBatchName & "')"
+        Dim svs As Reports.Collection.StockDetails = GetStockValuationDetails(criteria, UtilityLibrary.GetCompanyValuationMethod)
+
+    End Sub
+    Public Shared Sub CalculateStockValuationForAllItems()
+        Dim criteria As String = ""
+        Dim svs As Reports.Collection.StockDetails = GetStockValuationDetails(criteria, UtilityLibrary.GetCompanyValuationMethod)
+
+    End Sub
+    Private Shared Function GetStockValuationDetails(ByVal criteria As String, ByVal method As eValuationMethod) As Reports.Collection.StockDetails
+        Dim stockVouchers As StockVoucherCollection
+        stockVouchers = GetStockVouchers(criteria)
+        Dim valueMethod As BaseValuationMethod
+        ' Each method shares the BaseValuationMethod.Grouping step. A method value not listed here
+        ' leaves valueMethod as Nothing and groups nothing.
+        Select Case method
+            Case eValuationMethod.Average
+                valueMethod = New AverageValuationMethod()
+                valueMethod.Grouping(stockVouchers)
+            Case eValuationMethod.FIFO
+                valueMethod = New FIFOValuationMethod()
+                valueMethod.Grouping(stockVouchers)
+            Case eValuationMethod.LastPurchase
+                valueMethod = New LastPurchaseValuationMethod()
+                valueMethod.Grouping(stockVouchers)
+            Case eValuationMethod.LIFO
+                valueMethod = New LIFOValuationMethod()
+                valueMethod.Grouping(stockVouchers)
+            Case eValuationMethod.StandardCost
+                valueMethod = New StandardCostValuationMethod()
+                valueMethod.Grouping(stockVouchers)
+        End Select
+
+    End Function
+End Class
+
+''' <summary>
+''' Shared rate lookup, filtering and grid grouping for every valuation method.
+''' </summary>
+Public MustInherit Class BaseValuationMethod
+    Private indentSize As Int32
+    Private indentChar As Char
+    ''' <summary>
+    ''' Always True, so trace lines are written whenever tracing has listeners.
+    ''' </summary>
+    Const ShowData As Boolean = True
+
+    Public Sub New()
+    End Sub
+
+#Region "Cosumption Rate"
+    Protected Function GetConsumptionRate(ByVal sv As StockVoucher) As Decimal
+
+    End Function
+#End Region
+
+    ''' <summary>
+    ''' Walks from startIndex down to index 0. It copies the rate of the nearest inward voucher of
+    ''' the same stock item onto dr. Returns False and leaves dr unchanged when none is found.
+    ''' </summary>
+    Protected Function LookupRateTop2Bottom(ByVal startIndex As Int32, ByVal dr As StockVoucher, ByRef ds As StockVoucherCollection) As Boolean
+        Dim returnValue As Boolean
+        While (startIndex >= 0)
+            'Avoid the first item which is outward
+            If ds.Item(startIndex).ActualQty > 0 Then
+                If FilterRecords(dr, eFieldNames.StockItemID, FilterCompareOperator.Is, ds.Item(startIndex).StockItemID) Then
+                    dr.SetOverridePrerate(ds.Item(startIndex).Rate)
+                    returnValue = True
+                    Exit While
+                End If
+            End If
+            startIndex -= 1
+        End While
+        Return returnValue
+    End Function
+    ''' <summary>
+    ''' Same search as LookupRateTop2Bottom, but it walks from startIndex up to the last index.
+    ''' </summary>
+    Protected Function LookupRateBottom2Top(ByVal startIndex As Int32, ByVal dr As StockVoucher, ByRef ds As StockVoucherCollection) As Boolean
+        Dim returnValue As Boolean
+        While (startIndex <= ds.Count - 1) ' Make sure the item is inbound item and not over ridden either
+            'Avoid the first item which is outward
+            If ds.Item(startIndex).ActualQty > 0 Then
+                If FilterRecords(dr, eFieldNames.StockItemID, FilterCompareOperator.Is, ds.Item(startIndex).StockItemID) Then
+                    dr.SetOverridePrerate(ds.Item(startIndex).Rate)
+                    returnValue = True
+                    Exit While
+                End If
+            End If
+            startIndex += 1
+        End While
+        Return returnValue
+    End Function
+    Sub Grouping(ByRef source As Object)
+        'Here we make it a GridTable object
+        Dim table As GridTable = source
+        table.GroupDropArea = Nothing
+
+        'A SortDescriptor Collection is created
+        Dim list As SortDescriptorList = New SortDescriptorList
+
+        list.Add(New SortColumnDescriptor("StockItemName", ListSortDirection.Ascending))
+
+        'Add one group to the Table Descriptors
+        table.TableDescriptor.GroupDescriptors.Add(New GroupDescriptor("StockItemID"))
+
+        ShowList("GroupLevels", table.TableDescriptor.GroupDescriptors)
+
+    End Sub
+    Private Sub ShowList(ByVal title As String, ByVal list As IList)
+        Trace.WriteLineIf(ShowData, title & ": ")
+        Dim sd As Object
+        For Each sd In list
+            Trace.WriteLineIf(ShowData, sd.ToString)
+        Next
+    End Sub
+    ''' <summary>
+    ''' Filter the given vouchers based on the filter value
+    ''' </summary>
+    Protected Function FilterRecords(ByVal dr As StockVoucher, ByVal recfilter As RecordFilter) As Boolean
+        Dim returnValue As Boolean
+
+        ' A Nothing voucher never matches.
+        If dr IsNot Nothing Then
+            Return FilterRecords(dr, recfilter.fieldName, recfilter.operator, recfilter.value)
+        End If
+
+        Return returnValue
+    End Function
+    ''' <summary>
+    ''' Filter the given vouchers based on the filter value
+    ''' </summary>
+    Protected Function FilterRecords(ByVal dr As StockVoucher, ByVal fieldName As eFieldNames, ByVal [operator] As FilterCompareOperator, ByVal value As Object) As Boolean
+        ' The field is compared by equality. Rate, Amount and any field not listed here never
+        ' match.
+        Dim filtercase As Boolean
+        Select Case fieldName
+            Case eFieldNames.StockItemID
+                ' CInt rounds a fractional value and throws on a non-numeric one.
+                filtercase = (dr.StockItemID = CInt(value))
+            Case eFieldNames.ActualQuantity
+                filtercase = (dr.ActualQty = CInt(value))
+            Case eFieldNames.Rate
+                '' For Rate.. use gt/lt
+            Case eFieldNames.Amount
+
+            Case eFieldNames.TrackingNumber
+                ' Case-insensitive match. A voucher whose TrackingNumber is Nothing throws here.
+                filtercase = (dr.TrackingNumber.ToLower() = value.ToString.ToLower())
+
+        End Select
+
+        Return filtercase
+
+    End Function
+
+    ''' <summary>
+    ''' Every voucher in stockVouchers with the same tracking number as a filtered voucher takes
+    ''' that voucher's rate. When two filtered vouchers share a tracking number, the later one's
+    ''' rate wins.
+    ''' </summary>
+    Protected Sub AdjustQuantitiesTrackingNumber(ByRef filteredStockVouchers As StockVoucherCollection, ByRef stockVouchers As StockVoucherCollection)
+        Dim dr As StockVoucher, vs As StockVoucher
+        For i As Integer = 0 To filteredStockVouchers.Count - 1
+            dr = filteredStockVouchers(i)
+            Dim filters As New ArrayList
+            filters.Add(New RecordFilter(eFieldNames.TrackingNumber, FilterCompareOperator.Is, dr.TrackingNumber))
+            Dim matchingVouchers As StockVoucherCollection = GetFilteredVouchers(stockVouchers, filters)
+            For k As Int32 = 0 To matchingVouchers.Count - 1
+                vs = matchingVouchers(k)
+                vs.SetOverridePrerate(dr.Rate)
+            Next
+        Next
+    End Sub
+    ''' <summary>
+    ''' Filters are ORed, so a voucher is kept when any filter matches. Input order is preserved,
+    ''' and an empty filter list returns an empty collection.
+    ''' </summary>
+    Protected Function GetFilteredVouchers(ByRef stockVouchers As StockVoucherCollection, ByVal filters As ArrayList) As StockVoucherCollection
+        Dim filtered As Boolean, filterResult As Boolean, recfilter As RecordFilter
+        Dim filteredStockVouchers As StockVoucherCollection = New StockVoucherCollection
+        Dim dr As StockVoucher
+
+        For i As Integer = 0 To stockVouchers.Count - 1
+            'Look for the last incoming entry
+            dr = stockVouchers.Item(i)
+            For k As Integer = 0 To filters.Count - 1
+                recfilter = filters.Item(k)
+                filterResult = FilterRecords(dr, recfilter)
+                filtered = filtered OrElse filterResult
+            Next
+            If filtered = True Then
+                filteredStockVouchers.Add(dr)
+                ' Reset for the next voucher. Without it, every voucher after the first match
+                ' would be kept too.
+                filtered = False
+            End If
+
+        Next
+        Return filteredStockVouchers
+    End Function
+End Class
+''' <summary>
+''' One condition for GetFilteredVouchers. Field values are public and can be changed after
+''' construction.
+''' </summary>
+Public Class RecordFilter
+
+    ''' <summary>Represents the field to filter on</summary>
+    Public fieldName As eFieldNames
+
+    ''' <summary>Represents the comparison operator</summary>
+    Public [operator] As FilterCompareOperator
+
+    ''' <summary>Represents the value to compare with</summary>
+    Public value As Object
+
+    ''' <summary>Constructor taking 3 parameters</summary>     
+    Public Sub New(ByVal _fieldName As eFieldNames, ByVal _operator As FilterCompareOperator, ByVal _value As Object)
+        'Property setting is initialises to set values of the object.    
+        MyBase.New()
+        Me.fieldName = _fieldName
+        Me.operator = _operator
+        Me.value = _value
+    End Sub
+End Class
+Public Class AverageValuationMethod
+    Inherits BaseValuationMethod
+    Implements IValuationMethod
+
+    Private AvgRate, ConsumptionRate As Dictionary(Of String, RateAmount)
+
+
+    Public Sub AdjustQuantities(ByRef stockVouchers As StockVoucherCollection, ByVal filters As System.Collections.ArrayList) Implements IValuationMethod.AdjustQuantities
+        Dim stockItemID As Int32 = -1, sv As StockVoucher, uniqueItemName As String, avgRateaa As Decimal
+        For i As Integer = 0 To stockVouchers.Count - 1
+            sv = stockVouchers.Item(i)
+            avgRateaa = GetAvgRate(i, stockVouchers, stockItemID, uniqueItemName)
+            sv.SetOverridePrerate(avgRateaa)
+
+        Next
+    End Sub
+
+    Private Function GetAvgRate(ByVal index As Int32, ByRef filteredStockVouchers As StockVoucherCollection, ByVal stockItemID As Int32, ByVal uniqueItemName As String) As Decimal
+
+    End Function
+End Class
+''' <summary>
+''' Quantity on hand with its amount. As a structure, each assignment copies it.
+''' </summary>
+Public Structure RateAmount
+    Public QtyOnHand As Decimal, Amount As Decimal
+
+    Public Sub New(ByVal QtyOnHand As Decimal, ByVal Amount As Decimal)
+        Me.QtyOnHand = QtyOnHand : Me.Amount = Amount
+    End Sub
+
+    Public Shared Operator +(ByVal Item1 As RateAmount, ByVal Item2 As RateAmount) As RateAmount
+
+    End Operator
+End Structure
+Public Class FIFOValuationMethod
+    Inherits BaseValuationMethod
+    Implements IValuationMethod
+
+    Private Inwards As Dictionary(Of String, StockVoucherCollection)
+    Public Sub AdjustQuantities(ByRef stockVouchers As StockVoucherCollection, ByVal filters As System.Collections.ArrayList) Implements IValuationMethod.AdjustQuantities
+
+    End Sub
+End Class
+Public Class LastPurchaseValuationMethod
+    Inherits BaseValuationMethod
+    Implements IValuationMethod
+
+    Public Sub AdjustQuantities(ByRef stockVouchers As StockVoucherCollection, ByVal filters As System.Collections.ArrayList) Implements IValuationMethod.AdjustQuantities
+
+    End Sub
+End Class
+Public Class LIFOValuationMethod
+    Inherits BaseValuationMethod
+    Implements IValuationMethod
+
+    Private Inwards As Dictionary(Of String, StockVoucherCollection)
+
+    Public Sub AdjustQuantities(ByRef stockVouchers As StockVoucherCollection, ByVal filters As System.Collections.ArrayList) Implements IValuationMethod.AdjustQuantities
+
+    End Sub
+
+
+End Class
+Public Class StandardCostValuationMethod
+    Inherits BaseValuationMethod
+    Implements IValuationMethod
+
+    Private Inwards As Dictionary(Of String, StockVoucherCollection)
+    Public Sub AdjustQuantities(ByRef stockVouchers As StockVoucherCollection, ByVal filters As System.Collections.ArrayList) Implements IValuationMethod.AdjustQuantities
+
+    End Sub
+End Class
+
+''' <summary>
+''' Combine keeps this side's value and drops the other's, so combining 5 with 8 gives 5.
+''' </summary>
+Public NotInheritable Class LastValueSummary
+    Inherits SummaryBase
+    Private _LastValue As Decimal
+    Public Shared Empty As LastValueSummary
+
+    Shared Sub New()
+        Empty = New LastValueSummary(0)
+    End Sub
+    ''' <summary>
+    ''' Every record starts from the shared Empty (0). The record itself is not read.
+    ''' </summary>
+    Public Shared Function CreateSummaryMethod(ByVal sd As SummaryDescriptor, ByVal record As Record) As Syncfusion.Collections.BinaryTree.ITreeTableSummary
+        Return LastValueSummary.Empty
+    End Function
+
+    Public Sub New(ByVal lastValue As Double)
+        'Property setting is initialises to set values of the object.
+        _LastValue = CDec(lastValue)
+    End Sub
+    Public ReadOnly Property LastValue() As Decimal
+        Get
+            Return _LastValue
+        End Get
+    End Property
+
+    Public Overrides Function Combine(ByVal other As Syncfusion.Grouping.SummaryBase) As Syncfusion.Grouping.SummaryBase
+        ' A summary of any other type fails this cast with InvalidCastException.
+        Return Me.Combine(CType(other, LastValueSummary))
+    End Function
+
+
+    Public Function Combine(ByVal other As LastValueSummary) As LastValueSummary
+        Return New LastValueSummary(_LastValue)
+    End Function
+
+    Public Overrides Function ToString() As String
+        Return "Minimum=" & _LastValue.ToString("0.##")
+    End Function
+
+
+End Class
+End Namespace

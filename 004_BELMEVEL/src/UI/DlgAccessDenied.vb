@@ -1,0 +1,15 @@
+Namespace UI
+''' <summary>
+''' Dialog built on BaseDialogs; its label text explains the missing permission.
+''' </summary>
+Public Class DlgAccessDenied
+    Inherits BELMEVEL.UI.BaseDialogs
+
+    Private Sub ButtonRequest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim sMsg As String
+        sMsg = "Please contact your System Administrator, Your request will be considered by him."
+        MessageBox.Show(sMsg, "Access Denied")
+    End Sub
+
+End Class
+End Namespace

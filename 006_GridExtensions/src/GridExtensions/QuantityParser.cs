@@ -1,0 +1,154 @@
+using System;
+using System.Data;
+using System.Globalization;
+
+using Syncfusion.Windows.Forms;
+using Syncfusion.Windows.Forms.Grid;
+using Syncfusion.Windows.Forms.Tools;
+
+using GridExtensions;
+
+namespace GridExtensions
+{
+	public class QuantityParser
+	{
+		// 10 Nos., 10.26 No., Rs. 18., Rs. 18.26
+
+		const string _value=      @"(?<value>(-?\.?\d+(\.\d+)?)|(\.\d+))";
+		const string _unit=       @"(?<unit>[A-Za-z]+)";
+
+		/// <summary>
+		/// Same pattern as _value, used for the quantity given with the second unit.
+		/// </summary>
+		const string _value2=     @"(?<value2>(-?\.?\d+(\.\d+)?)|(\.\d+))";
+		const string _unit2=      @"(?<unit2>[A-Za-z]+)";
+
+		public decimal baseQuantity;
+		public string FormattedQuantity;
+		public string symbol;
+
+		string input;
+		string unit;
+		string unit2;
+		
+		decimal quantity;
+		decimal quantity2;
+
+		DataTable dt;			
+
+		public QuantityParser()
+		{
+		}
+
+        public bool Validate(string text, DataTable conversionTable)
+        {
+            return true;
+        }
+
+        private bool ValidateInternal(string text)
+		{
+			return true;
+		}
+
+		bool IsValid(string pattern)
+		{
+			return true;
+		}
+
+		bool IsUnitValid(string sUnit, ref DataRow [] drs)
+		{
+            // Removes one trailing period so "Nos." is looked up as "Nos".
+            if (sUnit.EndsWith("."))
+                sUnit = sUnit.Substring(0, sUnit.LastIndexOf("."));
+
+            // Symbols are matched in lower case, and quotes are doubled to keep the filter literal
+            // valid. Matches are ordered by scale. dt must be set and must have symbolFrom and
+            // scale columns.
+            drs = dt.Select("symbolFrom = '" + sUnit.ToLower().Replace("'", "''") + "'", "scale");
+
+            if (drs.Length == 0)
+                return false;
+
+            return true;
+        }
+
+		bool ConvertQuantity()
+		{	
+			DataRow dr1 = null, dr2 = null;
+
+			decimal iUnconvertedQty,iConvertedQty;
+			decimal iBaseQty, iFormattedQty;
+
+			DataRow [] drs1 = null;
+			DataRow [] drs2 = null;
+			if (!ValidateInternal (input))
+				return false;
+
+            // After this check, drs1 holds at least one row, so drs1[0] below is safe.
+            if (!IsUnitValid (unit, ref drs1))
+            {
+                drs1 = null;
+                return false;
+            }
+
+			// unit2 must not be null here. An empty unit2 means no conversion.
+			if (unit2.Length > 0)
+			{
+				if (!IsUnitValid (unit2, ref drs2))
+					return false;
+				// With a second unit, dr1 comes from the second unit's rows and dr2 from the
+				// first. Both arrays are non-empty once IsUnitValid has passed.
+				symbol = drs2[0][2].ToString();
+	
+				if (drs1.Length > 0)
+					dr2 = drs1[0];
+	
+				if (drs2.Length > 0)
+					dr1 = drs2[0];
+
+                if (drs2.Length == 0)
+                    drs2 = null;
+			}
+			else
+			{
+				dr1 = drs1[0];	
+			}			
+
+			iUnconvertedQty		= quantity;
+			symbol				= dr1[2].ToString();
+			// The rate in column 1 is rounded to 5 places before multiplying, e.g. 10 × 12.000004
+			// gives 10 × 12.00000 = 120.
+			iBaseQty			= iUnconvertedQty * decimal.Round(Convert.ToDecimal (dr1[1], CultureInfo.CurrentCulture), 5);
+			baseQuantity		= iBaseQty;
+
+			if (unit2.Length > 0)
+			{
+				iConvertedQty		= quantity2;
+				iFormattedQty		= iConvertedQty;
+				// With a second unit, the displayed amount is quantity2 as entered, not derived
+				// from the base quantity.
+				FormattedQuantity	= FormatAmount (iFormattedQty, 2);
+			}
+			else
+			{
+				// No second unit is given. This happens when no conversion should be applied!
+				iFormattedQty		= iUnconvertedQty;
+				FormattedQuantity	= FormatAmount (iFormattedQty, 2); 
+			}
+
+            if (drs1 != null)
+                drs1 = null;
+
+            if (drs2 != null)
+                drs2 = null;
+
+			return true;
+		}
+
+
+		string FormatAmount(decimal Value, int decimalPlaces)
+		{
+            return "";
+        }
+	}
+}

@@ -1,0 +1,532 @@
+Imports System.Xml.XPath
+Imports System.Xml
+Imports Microsoft.VisualBasic
+Imports BELMEVEL
+
+''' <summary>
+''' Binary serialization copies every instance field, including the Friend list and the ILedger and
+''' allocation fields. Any object stored in them at run time must itself be serializable, or
+''' serializing this entry throws.
+''' </summary>
+<System.Serializable()> _
+Public Class AccountingAllocation
+    Inherits BaseChildEntity
+    Implements IAccountingAllocation
+
+    Private mTagName As String
+    Private mRateOfInvoiceTax As Decimal
+    Private mAmount As Decimal
+    Private mIsDeemedPositive As Boolean
+    Private mLedgerFromItem As Boolean
+    Private mLedgerName As String
+    Private mNarration As String
+    Private mRemoveZeroEntries As Boolean
+    Private mTaxClassificationName As String
+    Private mTDSPartyName As String
+    Private mVATAssessableValue As Decimal
+    Private mIsDrBackgroundEntry As Boolean
+    Private mRateOfInvoiceTaxInMaster As Decimal
+    Private mSTCRAdjPercent As Decimal
+    ''' <summary>
+    ''' This shares eTypeOfCalculations with mMethodType, so a value valid for one is valid for the
+    ''' other.
+    ''' </summary>
+    Private mTypeOfDuty As eTypeOfCalculations
+    Private mSerialNumInPla As String
+    Private mAmountString As String
+    Private mLedgerID As Integer
+    Private mTDSPartyID As Integer
+    Private mVoucherClassID As Integer
+
+    Private mLIST_INTERESTCOLLECTIONS As IInterestCollections
+    Private mLIST_TAXBILLALLOCATIONS As ITaxBillAllocations
+    Private mLIST_BILLALLOCATIONS As IBillAllocations
+    Private mLIST_CATEGORYALLOCATIONS As ICategoryAllocations
+    ''' <summary>
+    ''' Friend rather than Private, so code in the same assembly can reach the inventory allocations
+    ''' directly, not only through the read-only List_InventoryAllocations.
+    ''' </summary>
+    Friend mLIST_INVENTORYALLOCATIONS As IInventoryAllocations
+    Private mLIST_TDSDeductions As ITDSDeductions
+    ''' <summary>
+    ''' Its type is a serializable class, so it can travel with this entry when the entry is
+    ''' serialized.
+    ''' </summary>
+    Private mAdditionalAccountingDetails As AdditionalAccountingEntries
+    ''' <summary>
+    ''' Structures.SubDetails entries are not reached through any public member.
+    ''' </summary>
+    Private Details() As Structures.SubDetails
+    Private iIndex As Integer
+
+    Private mCustomerAccount As ILedger
+    Private mCardNo As String
+    Private mBankName As String
+    Private mChequeNo As String
+    Private mCashTendered As Decimal
+    Private mBalance As Decimal
+    Private mPaymentMode As ePaymentMode
+    Private mForexAmount As Decimal
+    Private mCurrencyID As Integer
+    Private mConversionRate As Decimal
+    Private mMethodType As eTypeOfCalculations
+    Private mTenderID As Integer
+    Private mVoucherFBTCategoryID As Integer
+
+    Private mTypeOfTaxPayment As eTypeOfTaxPayment
+    Private mVoucherRowType As eVoucherRowType
+
+    Private mSalesVoucherNo As String
+
+    Public Sub New()
+        MyBase.New()
+    End Sub
+
+    Public Sub New(ByVal tagName As String)
+        MyBase.New()
+    End Sub
+#Region "Properties"
+    Public Property Amount() As Decimal Implements IAccountingAllocation.Amount
+        Get
+            Return Nothing
+        End Get
+        Set(ByVal value As Decimal)
+        End Set
+    End Property
+
+    Public Property IsDeemedPositive() As Boolean Implements IAccountingAllocation.IsDeemedPositive
+        Get
+            Return False
+        End Get
+        Set(ByVal value As Boolean)
+        End Set
+    End Property
+    Public Property LedgerName() As String Implements IAccountingAllocation.LedgerName
+        Get
+            Return Nothing
+        End Get
+        Set(ByVal value As String)
+        End Set
+    End Property
+    Public ReadOnly Property List_BillAllocations() As IBillAllocations Implements IAccountingAllocation.List_BillAllocations
+        Get
+            Return Nothing
+        End Get
+    End Property
+    Public ReadOnly Property List_CategoryAllocations() As ICategoryAllocations Implements IAccountingAllocation.List_CategoryAllocations
+        Get
+            Return Nothing
+        End Get
+    End Property
+    Public ReadOnly Property List_InventoryAllocations() As IInventoryAllocations Implements IAccountingAllocation.List_InventoryAllocations
+        Get
+            Return Nothing
+        End Get
+    End Property
+    Public ReadOnly Property List_TaxBillAllocations() As ITaxBillAllocations Implements IAccountingAllocation.List_TaxBillAllocations
+        Get
+            Return Nothing
+        End Get
+    End Property
+    Public ReadOnly Property List_InterestCollections() As IInterestCollections Implements IAccountingAllocation.List_InterestCollections
+        Get
+            Return Nothing
+        End Get
+    End Property
+    ''' <summary>
+    ''' This is not part of IAccountingAllocation, so callers holding only the interface cannot see
+    ''' TDS deductions.
+    ''' </summary>
+    Public ReadOnly Property List_TDSDeductions() As ITDSDeductions
+        Get
+            Return Nothing
+        End Get
+    End Property
+    Public Property Narration() As String Implements IAccountingAllocation.Narration
+        Get
+            Return Nothing
+        End Get
+        Set(ByVal value As String)
+        End Set
+    End Property
+    Public Property RateOfInvoiceTax() As Decimal Implements IAccountingAllocation.RateOfInvoiceTax
+        Get
+            Return Nothing
+        End Get
+        Set(ByVal value As Decimal)
+        End Set
+    End Property
+    Public Property TaxClassificationName() As eTaxClassification Implements IAccountingAllocation.TaxClassificationName
+        Get
+            Return Nothing
+        End Get
+        Set(ByVal value As eTaxClassification)
+        End Set
+    End Property
+    Public Property TDSPartyName() As String
+        Get
+            Return Nothing
+        End Get
+        Set(ByVal value As String)
+        End Set
+    End Property
+    Public Property TypeOfDuty() As eTypeOfCalculations Implements IAccountingAllocation.TypeOfDuty
+        Get
+            Return Nothing
+        End Get
+        Set(ByVal value As eTypeOfCalculations)
+        End Set
+    End Property
+    Public Property VATAssessableValue() As Decimal Implements IAccountingAllocation.VATAssessableValue
+        Get
+            Return Nothing
+        End Get
+        Set(ByVal value As Decimal)
+        End Set
+    End Property
+    Public Property AmountString() As String
+        Get
+            Return Nothing
+        End Get
+        Set(ByVal value As String)
+        End Set
+    End Property
+    Public Property LedgerID() As Integer
+        Get
+            Return 0
+        End Get
+        Set(ByVal value As Integer)
+        End Set
+    End Property
+    ''' <summary>
+    ''' Read-only, so it cannot be assigned from outside. RefreshParam is the public method paired
+    ''' with it.
+    ''' </summary>
+    Public ReadOnly Property Param() As BELMEVEL.CommonClass.LedgerParameters
+        Get
+            Return Nothing
+        End Get
+    End Property
+    Public Property AdditionalAccountingDetails() As AdditionalAccountingEntries
+        Get
+            Return Nothing
+        End Get
+        Set(ByVal value As AdditionalAccountingEntries)
+        End Set
+    End Property
+    Public Property TDSPartyID() As Integer
+        Get
+            Return 0
+        End Get
+        Set(ByVal value As Integer)
+        End Set
+    End Property
+    Public Property CustomerAccount() As ILedger
+        Get
+            Return Nothing
+        End Get
+        Set(ByVal value As ILedger)
+        End Set
+    End Property
+    Public Property CreditCardNo() As String
+        Get
+            Return Nothing
+        End Get
+        Set(ByVal value As String)
+        End Set
+    End Property
+    Public Property BankName() As String
+        Get
+            Return Nothing
+        End Get
+        Set(ByVal value As String)
+        End Set
+    End Property
+    Public Property ChequeNo() As String
+        Get
+            Return Nothing
+        End Get
+        Set(ByVal value As String)
+        End Set
+    End Property
+    Public Property CashTendered() As Decimal
+        Get
+            Return Nothing
+        End Get
+        Set(ByVal value As Decimal)
+        End Set
+    End Property
+    Public Property Balance() As Decimal
+        Get
+            Return Nothing
+        End Get
+        Set(ByVal value As Decimal)
+        End Set
+    End Property
+    Public Property PaymentMode() As ePaymentMode
+        Get
+            Return Nothing
+        End Get
+        Set(ByVal value As ePaymentMode)
+        End Set
+    End Property
+    Public Property RemoveZeroEntries() As Boolean
+        Get
+            Return False
+        End Get
+        Set(ByVal value As Boolean)
+        End Set
+    End Property
+    Public Property STCRADJPercent() As Decimal
+        Get
+            Return Nothing
+        End Get
+        Set(ByVal value As Decimal)
+        End Set
+    End Property
+    Public Property IsDrBackgroundEntry() As Boolean
+        Get
+            Return False
+        End Get
+        Set(ByVal value As Boolean)
+        End Set
+    End Property
+    Public Property LedgerFromItem() As Boolean
+        Get
+            Return False
+        End Get
+        Set(ByVal value As Boolean)
+        End Set
+    End Property
+    Public Property SerialNumInPla() As String
+        Get
+            Return Nothing
+        End Get
+        Set(ByVal value As String)
+        End Set
+    End Property
+
+#End Region
+
+#Region "Methods"
+
+    ''' <summary>
+    ''' Overrides the base entity's XML writer and is paired with LoadXML below. Any element added
+    ''' here needs matching reading there.
+    ''' </summary>
+    Public Overrides Function GetXML() As String
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Prefixed XPath expressions against nav only resolve through nsmgr, so the same manager must
+    ''' carry every prefix the document uses.
+    ''' </summary>
+    Public Overrides Function LoadXML(ByVal nav As System.Xml.XPath.XPathNavigator, ByVal nsmgr As System.Xml.XmlNamespaceManager) As Boolean
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Friend, so saving is driven from inside the assembly. IsItemKit defaults to False when the
+    ''' caller omits it.
+    ''' </summary>
+    Friend Sub InternalSave(ByVal VouchersID As Integer, ByVal InventoryID As Integer, ByVal index As Integer, Optional ByVal IsItemKit As Boolean = False)
+    End Sub
+
+    Public Sub SetDeemedAmount()
+    End Sub
+
+    Public Sub CalculateVatAssessableAmount()
+    End Sub
+
+    Private Sub CalculateCSTAssessableValue()
+    End Sub
+
+    Public Sub RefreshParam()
+    End Sub
+
+    Public Overrides Function IsValid() As Boolean
+        Return False
+    End Function
+
+    Public Function CalculateVAT() As Decimal
+        Return Nothing
+    End Function
+
+    Public Function GetServiceTaxAmount() As Decimal
+        Return Nothing
+    End Function
+
+    Public Function GetMRPAmount() As Decimal
+        Return Nothing
+    End Function
+
+    Public Function IsAssessableAmount() As Boolean
+        Return False
+    End Function
+
+    Public Function CalculateAmountFromPercentageSetInVoucherClass() As Decimal
+        Return Nothing
+    End Function
+
+    Public Function CalculateAmountFromPercentage() As Decimal
+        Return Nothing
+    End Function
+
+    Public Function IsTaxExempt() As Boolean
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' With no argument, IsCalcTaxOnCurrentSubTotal is True.
+    ''' </summary>
+    Public Function GetCurrentSubTotal(Optional ByVal IsCalcTaxOnCurrentSubTotal As Boolean = True) As Decimal
+        Return Nothing
+    End Function
+
+    Private Function InternalIsValid() As Boolean
+        Return False
+    End Function
+
+    Private Function SaveToVoucher(ByVal VouchersID As Integer, ByVal InventoryID As Integer, Optional ByVal IsItemKit As Boolean = False) As Integer
+        Return 0
+    End Function
+
+    Private Function GetVatAssessableAmount() As Decimal
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Works in Double, so Decimal amounts passed in are converted. Digits beyond about 15
+    ''' significant places can change on the way through.
+    ''' </summary>
+    Private Function Round(ByVal value As Double, ByVal roundingLimit As Double, ByVal method As eRoundingMethods) As Double
+        Return 0
+    End Function
+
+    Private Function GetAmtToCalculateForTaxBasedOnItemRate() As Decimal
+        Return Nothing
+    End Function
+
+    Private Function GetAmtToCalculateForTaxBasedOnVatRate() As Decimal
+        Return Nothing
+    End Function
+
+    Private Function GetPreviousTaxLedger() As AccountingAllocation
+        Return Nothing
+    End Function
+
+    Private Function GetRateOfVat(ByVal TaxClassificationID As Integer) As Decimal
+        Return Nothing
+    End Function
+
+    Private Function GetVatAmountForItem(ByVal TaxClassificationID As Integer, ByVal MRP As Decimal) As Decimal
+        Return Nothing
+    End Function
+
+    Private Function IsPreviousLedgersOtherThanVat(ByVal IAL As InventoryAllocations) As Boolean
+    End Function
+
+    ''' <summary>
+    ''' With no argument, ShowAbsoluteValue is False.
+    ''' </summary>
+    Public Function GetCurrencyAmountString(Optional ByVal ShowAbsoluteValue As Boolean = False) As String
+        Return Nothing
+    End Function
+
+    Private Function GetCurrencyString(Optional ByVal ShowAbsoluteValue As Boolean = False) As String
+        Return Nothing
+    End Function
+
+    Private Function GetAmountIfRateChanged() As Decimal
+        Return Nothing
+    End Function
+
+    Friend Function GetSQL() As String
+        Return Nothing
+    End Function
+
+    Private Function SaveToVoucherINSQL() As String
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Visual Basic requires = and &lt;&gt; to be overloaded together. Change them as a pair, and
+    ''' use Is for reference or Nothing checks so these overloads are not invoked.
+    ''' </summary>
+    Public Shared Operator =(ByVal V1 As AccountingAllocation, ByVal V2 As AccountingAllocation) As Boolean
+        Return False
+    End Operator
+
+    ''' <summary>
+    ''' This must stay the counterpart of = above, so that V1 &lt;&gt; V2 matches Not (V1 = V2).
+    ''' </summary>
+    Public Shared Operator <>(ByVal V1 As AccountingAllocation, ByVal V2 As AccountingAllocation) As Boolean
+        Return False
+    End Operator
+
+#End Region
+
+    Public Property ForexAmount() As Decimal
+        Get
+            Return Nothing
+        End Get
+        Set(ByVal value As Decimal)
+        End Set
+    End Property
+    Public Property CurrencyID() As Integer
+        Get
+            Return 0
+        End Get
+        Set(ByVal value As Integer)
+        End Set
+    End Property
+    Public Property ConversionRate() As Decimal
+        Get
+            Return Nothing
+        End Get
+        Set(ByVal value As Decimal)
+        End Set
+    End Property
+
+    Public Property TenderID() As Integer
+        Get
+            Return 0
+        End Get
+        Set(ByVal value As Integer)
+        End Set
+    End Property
+    ''' <summary>
+    ''' This is one of the few ID properties exposed through IAccountingAllocation. TenderID,
+    ''' CurrencyID and LedgerID are reachable only on the class.
+    ''' </summary>
+    Public Property VoucherFBTCategoryID() As Integer Implements IAccountingAllocation.VoucherFBTCategoryID
+        Get
+            Return 0
+        End Get
+        Set(ByVal value As Integer)
+        End Set
+    End Property
+    Public Property TypeOfTaxPayment() As eTypeOfTaxPayment Implements IAccountingAllocation.TypeOfTaxPayment
+        Get
+            Return Nothing
+        End Get
+        Set(ByVal value As eTypeOfTaxPayment)
+        End Set
+    End Property
+    Public Property VoucherRowType() As eVoucherRowType
+        Get
+            Return Nothing
+        End Get
+        Set(ByVal value As eVoucherRowType)
+        End Set
+    End Property
+    Public Property SalesVoucherNo() As String
+        Get
+            Return Nothing
+        End Get
+        Set(ByVal value As String)
+        End Set
+    End Property
+
+End Class

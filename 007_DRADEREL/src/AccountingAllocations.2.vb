@@ -1,0 +1,77 @@
+Imports BELMEVEL
+Imports System
+Imports System.Xml.Serialization
+Imports System.Data.SqlClient
+<Serializable()>
+Public Class AccountingAllocations
+    Inherits GenericCollection(Of IAccountingAllocation)
+    Implements IAccountingAllocations
+    Friend Sub Save(ByVal VouchersID As Int32, ByVal InventoryID As Int32)
+        TPLUSPLUS.DB.ExecuteNonQuery(GetSQLString())
+    End Sub
+
+    Friend Function GetSQLString() As String
+
+        Dim sqlString As String = ""
+
+        For Each acctAlloc As IAccountingAllocation In Items
+
+            sqlString += String.Format(DRADERELQueries.ACCTALLOC, acctAlloc.VouchersID, acctAlloc.ID, acctAlloc.LedgerID, acctAlloc.Amount, acctAlloc.IsNormalCalculationSet) + Environment.NewLine
+
+        Next
+
+        Return sqlString
+
+    End Function
+
+#Region "IAccountingAllocations Members"
+
+    Default Public ReadOnly Property TotalAmount(Optional ByVal IsPos As Boolean = False) As Decimal Implements IAccountingAllocations.TotalAmount
+        Get
+            If IsPos Then
+                Return Me.FindAll(New Predicate(Of IAccountingAllocation)(Function(item) item.DeemedPositive = True)).Sum(Function(v) v.Amount)
+            Else
+                Return Me.FindAll(New Predicate(Of IAccountingAllocation)(Function(item) item.DeemedPositive = False)).Sum(Function(v) v.Amount)
+            End If
+        End Get
+    End Property
+
+    Public Shadows Function GetXML() As String Implements IAccountingAllocations.GetXML
+        GetXML = XMLInterface.Serialize(Me)
+    End Function
+
+    Public Function IsValid() As Boolean Implements IAccountingAllocations.IsValid
+        If Me.Count >= 0 Then
+            Return True
+        End If
+        Return False
+    End Function
+
+    Public Shared Operator =(ByVal V1 As AccountingAllocations, ByVal V2 As AccountingAllocations) As Boolean
+
+        'If both are nothing then return true
+        If V1 Is Nothing AndAlso V2 Is Nothing Then
+            Return True
+        End If
+        'If either of them is nothing then return false
+        If V1 Is Nothing OrElse V2 Is Nothing Then
+            Return False
+        End If
+        If Not V1.Count = V2.Count Then
+            Return False
+        End If
+        For i As Integer = 0 To V1.Count - 1
+            If Not (V1(i) = V2(i)) Then
+                Return False
+            End If
+        Next
+        Return True
+    End Operator
+
+    Public Shared Operator <>(ByVal V1 As AccountingAllocations, ByVal V2 As AccountingAllocations) As Boolean
+        Return Not V1 = V2
+    End Operator
+
+#End Region
+
+End Class

@@ -1,0 +1,47 @@
+Imports BELMEVEL
+''' <summary>
+''' One address line, written as a single element named by the constructor's tag.
+''' </summary>
+<Serializable()> Public Class Address
+    Inherits BaseChildEntity
+    Implements IAddress
+
+    Private sTagName As String
+
+#Region "Constructor"
+
+    Public Sub New()
+
+    End Sub
+
+    Public Sub New(ByVal _sTagName As String)
+        sTagName = _sTagName
+    End Sub
+#End Region
+
+#Region "Implementation of iAddress"
+
+    Private mValue As String
+    Public Property Value() As String Implements IAddress.Value
+        Get
+            Return mValue
+        End Get
+        Set(ByVal Value As String)
+            mValue = Value
+        End Set
+    End Property
+
+    Public Overrides Function GetXML() As String
+        ' Value goes in as element text unchanged. A Nothing Value gives an empty element, e.g.
+        ' <City></City>.
+        Dim sRetValue As String = "<" & sTagName & ">" & Value & "</" & sTagName & ">"
+        Return sRetValue
+    End Function
+
+    Public Overrides Function LoadXML(ByVal nav As System.Xml.XPath.XPathNavigator, _
+                    ByVal nsmgr As System.Xml.XmlNamespaceManager) As Boolean
+
+    End Function
+#End Region
+
+End Class

@@ -1,0 +1,32 @@
+Imports BELMEVEL
+Imports System
+Imports TPLUSPLUS
+<Serializable()>
+Public Class BatchAllocations
+    Inherits GenericCollection(Of IBatchAllocation)
+    Implements IBatchAllocations
+
+    Public Shadows Function GetXML() As String Implements IBatchAllocations.GetXML
+
+    End Function
+
+    Public Function IsValid() As Boolean Implements IBatchAllocations.IsValid
+
+    End Function
+
+    Friend Sub Save(ByVal InventoryID As Int32, ByVal StockItemID As Int32, ByVal Rate As Decimal)
+
+    End Sub
+
+    Friend Function GetSQLString() As String
+
+    End Function
+
+    Public Shared Operator =(ByVal V1 As BatchAllocations, ByVal V2 As BatchAllocations) As Boolean
+
+    End Operator
+
+    Public Shared Operator <>(ByVal V1 As BatchAllocations, ByVal V2 As BatchAllocations) As Boolean
+
+    End Operator
+End Class

@@ -1,0 +1,56 @@
+Imports BELMEVEL
+Imports System
+Imports System.Xml.Serialization
+Imports System.Data.SqlClient
+Imports TPLUSPLUS
+<Serializable()>
+Public Class BillAllocations
+    Inherits GenericCollection(Of IBillAllocation)
+    Implements IBillAllocations
+    Public Function IsValid() As Boolean Implements IBillAllocations.IsValid
+        If Me.Count > 0 Then
+            Return True
+        End If
+        Return False
+    End Function
+
+    Public Shadows Function GetXML() As String Implements IBillAllocations.GetXML
+        GetXML = XMLInterface.Serialize(Me)
+    End Function
+
+    Friend Sub Save(ByVal VoucherID As Int32, ByVal VouchersID As Int32, ByVal LedgerID As Int32)
+        TPLUSPLUS.DB.ExecuteNonQuery(GetSQLString())
+    End Sub
+    Friend Function GetSQLString() As String
+        Dim sqlString As String = ""
+        For Each billalloc As BillAllocation In Items
+            sqlString += String.Format(DRADERELQueries.BILLALLOC, billalloc.VouchersID, billalloc.Name, billalloc.BillType, billalloc.BillCreditPeriod, billalloc.BillCreditPeriodString, billalloc.Amount, billalloc.BillDate, billalloc.ForeignAmount) + Environment.NewLine
+        Next
+        Return sqlString
+    End Function
+
+    Public Shared Operator =(ByVal V1 As BillAllocations, ByVal V2 As BillAllocations) As Boolean
+
+        'If both are nothing then return true
+        If V1 Is Nothing AndAlso V2 Is Nothing Then
+            Return True
+        End If
+        'If either of them is nothing then return false
+        If V1 Is Nothing OrElse V2 Is Nothing Then
+            Return False
+        End If
+        If Not V1.Count = V2.Count Then
+            Return False
+        End If
+        For i As Integer = 0 To V1.Count - 1
+            If Not (V1(i) = V2(i)) Then
+                Return False
+            End If
+        Next
+        Return True
+    End Operator
+
+    Public Shared Operator <>(ByVal V1 As BillAllocations, ByVal V2 As BillAllocations) As Boolean
+        Return Not V1 = V2
+    End Operator
+End Class

@@ -1,0 +1,23 @@
+Imports BELMEVEL
+Imports System
+<Serializable()>
+Public Class InvoiceDelNotes
+    Inherits GenericCollection(Of IInvoiceDelNote)
+    Implements IInvoiceDelNotes
+    Public Shadows Function GetXML() As String Implements IInvoiceDelNotes.GetXML
+        GetXML = XMLInterface.Serialize(Me)
+    End Function
+
+    Friend Sub Save(ByVal VouchersID As Int32)
+        'Delete and add new collection
+        TPLUSPLUS.DB.ExecuteNonQuery(GetSQLString())
+    End Sub
+
+    Friend Function GetSQLString() As String
+        Dim sqlString As String = ""
+        For Each invDelNote As InvoiceDelNote In Items
+            sqlString += String.Format(DRADERELQueries.INVOICEDELNOTES, invDelNote.VouchersID, invDelNote.Name, invDelNote.Index) + Environment.NewLine
+        Next
+        Return sqlString
+    End Function
+End Class

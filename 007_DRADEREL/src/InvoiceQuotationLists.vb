@@ -1,0 +1,23 @@
+Imports BELMEVEL
+Imports System
+<Serializable()>
+Public Class InvoiceQuotationLists
+    Inherits GenericCollection(Of IInvoiceQuotationList)
+    Implements IInvoiceQuotationLists
+    Public Shadows Function GetXML() As String Implements IInvoiceQuotationLists.GetXML
+        GetXML = XMLInterface.Serialize(Me)
+    End Function
+
+    Friend Sub Save(ByVal VouchersID As Int32)
+        'Delete and add new collection
+        TPLUSPLUS.DB.ExecuteNonQuery(GetSQLString())
+    End Sub
+    Friend Function GetSQLString() As String
+        Dim sqlString As String = ""
+        For Each invOrderList As InvoiceQuotationList In Items
+            sqlString += String.Format(DRADERELQueries.INVOICEQUOTATIONLISTS, invOrderList.VouchersID, invOrderList.ID, invOrderList.Name, invOrderList.Index) + Environment.NewLine
+        Next
+
+        Return sqlString
+    End Function
+End Class

@@ -1,0 +1,54 @@
+Imports System.Xml
+Imports System.Xml.XPath
+''' <summary>
+''' Derives from Voucher directly, not from StockJournal, so changes to StockJournal never reach
+''' this class.
+''' </summary>
+<Serializable()> _
+Public Class PhysicalStock
+    Inherits Voucher
+    Implements BELMEVEL.IPhysicalStock 'Physical Stock
+
+#Region "Variables"
+    Private mLIST_INVENTORYALLOCATIONS As BELMEVEL.IInventoryAllocations
+#End Region
+
+#Region "Properties"
+    ''' <summary>
+    ''' Read-only: callers change the list's contents but cannot swap the list itself.
+    ''' </summary>
+    Public ReadOnly Property LIST_INVENTORYALLOCATIONS() As BELMEVEL.IInventoryAllocations Implements BELMEVEL.IPhysicalStock.LIST_INVENTORYALLOCATIONS
+        Get
+        End Get
+    End Property
+
+#End Region
+
+#Region "Methods"
+
+    Protected Overrides Function GetUDFAndOtherTags() As String
+
+    End Function
+
+    ''' <summary>Method to process XML Nodes and load data</summary>
+    ''' <param name="nav">XPathNavigator</param>
+    ''' <param name="nsmgr">XmlNamespaceManager</param>
+    ''' <returns>Boolean (True/False)</returns>
+    Public Overrides Function LoadXML(ByVal nav As XPathNavigator, ByVal nsmgr As XmlNamespaceManager) As Boolean
+
+    End Function
+    ''' <summary>Perform Validation</summary>
+    Public Overrides Function IsValid() As Boolean
+
+    End Function
+    Public Overrides Sub Save()
+
+    End Sub
+    Private Function InternalIsValid() As Boolean
+
+    End Function
+    Private Sub StoreCurrencyValues()
+    End Sub
+#End Region
+
+End Class

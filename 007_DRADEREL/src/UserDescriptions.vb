@@ -1,0 +1,23 @@
+Imports BELMEVEL
+Imports System
+<Serializable()>
+Public Class UserDescriptions
+    Inherits GenericCollection(Of IUserDescription)
+    Implements IUserDescriptions
+    Public Shadows Function GetXML() As String Implements IUserDescriptions.GetXML
+        GetXML = XMLInterface.Serialize(Me)
+    End Function
+
+    Friend Sub Save(ByVal InventoryID As Int32, ByVal index As Int32)
+        'Delete and add new collection
+        TPLUSPLUS.DB.ExecuteNonQuery(GetSQLString())
+    End Sub
+
+    Friend Function GetSQLString() As String
+        Dim sqlString As String = ""
+        For Each ud As UserDescription In Items
+            sqlString += String.Format(DRADERELQueries.USERDESCRIPTION, ud.UserDescription) + Environment.NewLine
+        Next
+        Return sqlString
+    End Function
+End Class

@@ -1,0 +1,63 @@
+Imports System.Windows.Forms
+Imports System.Drawing
+Imports System.Drawing.Drawing2D
+
+Public Class OutlookButton
+    Inherits Button
+
+#Region "Private Enums"
+    ''' <summary>
+    ''' Named like System.Windows.Forms.ButtonState, so inside this class ButtonState means this
+    ''' enum.
+    ''' </summary>
+    Private Enum ButtonState
+        Normal
+        Hover
+        Pressed
+        ''' <summary>
+        ''' Selected exists only here; the round button has no such state.
+        ''' </summary>
+        Selected
+    End Enum
+#End Region
+
+#Region "Private Variables"
+    ''' <summary>
+    ''' Starts as Normal, value 0, the default for an enum field.
+    ''' </summary>
+    Private state As ButtonState
+    Private mSelected As Boolean
+#End Region
+
+#Region "Public Properties"
+    Public Property Selected() As Boolean
+        Get
+            Return False
+        End Get
+        Set(ByVal Value As Boolean)
+        End Set
+    End Property
+#End Region
+
+#Region "Private Event Handlers"
+
+    Private Sub OutlookButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub OutlookButton_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    End Sub
+
+    Private Sub OutlookButton_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub OutlookButton_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub OutlookButton_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    End Sub
+
+    Private Sub OutlookButton_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    End Sub
+#End Region
+
+End Class

@@ -1,0 +1,54 @@
+Imports System.Drawing
+Imports System.Drawing.Drawing2D
+
+Public Class OutlookRoundButton
+    Inherits Button
+
+#Region "Private Enums"
+    ''' <summary>
+    ''' This enum hides System.Windows.Forms.ButtonState within the class, so that type must be
+    ''' written in full here.
+    ''' </summary>
+    Private Enum ButtonState
+        Normal
+        Hover
+        Pressed
+    End Enum
+#End Region
+
+#Region "Private Variables"
+    ''' <summary>
+    ''' Defaults to Normal, value 0. There is no Selected state in this button.
+    ''' </summary>
+    Private state As ButtonState
+    Private mPrevious As Boolean
+
+#End Region
+
+#Region "Public Properties"
+    Public Property Previous() As Boolean
+        Get
+            Return False
+        End Get
+        Set(ByVal Value As Boolean)
+        End Set
+    End Property
+#End Region
+
+#Region "Private Event Handlers"
+    Private Sub OutlookButton_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    End Sub
+
+    Private Sub OutlookButton_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub OutlookButton_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub OutlookButton_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    End Sub
+
+    Private Sub OutlookButton_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    End Sub
+#End Region
+End Class

@@ -1,0 +1,798 @@
+#Region "Imports"
+Imports VSMSG
+Imports BELMEVEL.UtilityLibrary
+Imports BELMEVEL.Transaction
+Imports BELMEVEL.Transaction.TxnResources
+Imports BELMEVEL.Resources
+Imports System.Drawing.Printing
+Imports System.Threading
+Imports BELMEVEL.DataSync
+Imports BELMEVEL.DataSync.Resources
+Imports TPlusPlus = BELMEVEL.Resources.TPlusPlus
+Imports System.Security.Principal
+Imports BELMEVEL.Extension
+Imports System.Net
+Imports System.IO
+Imports System.Text
+Imports BELMEVEL.Reports
+Imports BELMEVEL.Reports.Resources
+Imports BELMEVEL.SmartList
+Imports BELMEVEL.UI.DataSyncInterface
+Imports BELMEVEL.DSLicense
+Imports Syncfusion.Windows.Forms.Tools
+Imports Syncfusion.Drawing
+Imports Syncfusion.Grouping
+Imports Syncfusion.Collections
+#End Region
+Namespace UI
+
+Partial Public Class MDIMain
+    Inherits HotKeyForm
+
+#Region "Member Variables"
+    Private MDIClientctrl As Control
+    Private IsClientOpen As Boolean
+    Private IsDownloadingData As Boolean
+    Private lIdleTime As Long
+    Private msg As Integer
+    Private SingleInstance As System.Threading.Mutex
+    Private cnt As Integer
+    Private Shared m_DefInstance As MDIMain
+
+#End Region
+
+    Public Delegate Sub LoadMain()
+
+#Region " Windows Form Designer generated code "
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+    End Sub
+#End Region
+
+    Public Shared Property DefInstance() As MDIMain
+        Get
+            If m_DefInstance Is Nothing OrElse m_DefInstance.IsDisposed Then
+                m_DefInstance = New MDIMain
+            End If
+            Return m_DefInstance
+        End Get
+        Set(ByVal value As MDIMain)
+            m_DefInstance = value
+        End Set
+    End Property
+
+#Region "Private Methods"
+#Region "Subroutine for timer"
+
+
+    <DebuggerHidden()> _
+    Private Sub ProtocolResponder()
+    End Sub
+
+    <DebuggerHidden()> _
+    Private Function GetUniqueIdentifier() As String
+        Dim strid As String = "1"
+        Return strid
+    End Function
+
+    <DebuggerHidden()> _
+    Private Sub BoostPriority()
+    End Sub
+
+#End Region
+
+    Private Sub OnTimerTasks(ByVal sender As Object, ByVal e As System.EventArgs)
+#If DEBUG Then
+        Me.tmrAutoBackup.Enabled = False
+
+#End If
+        Call CreatePool()
+    End Sub
+    Private Sub CreatePool()
+        Dim myCallBack As New WaitCallback(AddressOf CallBackFunction)
+        System.Threading.ThreadPool.QueueUserWorkItem(myCallBack)
+    End Sub
+    Private Sub CallBackFunction(ByVal state As Object)
+        Call BELMEVELLib_Tasks.CheckRunningTasks()
+    End Sub
+
+    ''' <summary>
+    ''' Load Tasks to be executed periodically
+    ''' </summary>
+    ''' <remarks>
+    ''' Tasks added are Messages, Email, BackUp etc.
+    ''' </remarks>
+    Friend Sub LoadScheduledTasks()
+        With Me.tmr
+            .Interval = 60000
+            .Enabled = True
+            AddHandler .Tick, AddressOf OnTimerTasks
+            .Start()
+        End With
+        Call InternetUpdates()
+        Call SyncShortcuts()
+    End Sub
+
+#Region "Multi Language Support"
+#Region "Image Path for MDI Form controls"
+
+    ''' <summary>
+    ''' Loads customizations to controls after the form is shown
+    ''' </summary>
+    ''' <remarks>
+    ''' </remarks>
+    Private Sub LoadCustomizations()
+        AddHandler bbiMyTplusplus.ItemClick, AddressOf GotoMyTplusplus
+        With CType(Me.BarManager1.Images, ImageList).Images
+            .Add(Resources.LoadIcon("NetworkInternetSmall.ico"))
+            .Add(Resources.LoadIcon("Mnu_Downarrow.ico"))
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Load images for controls
+    ''' </summary>
+    ''' <remarks></remarks>
+    Private Sub LoadImagesForControls()
+        'bbiMyTplusplus
+        Dim imlm As New ImageList
+        imlm.Images.Add(Resources.LoadIcon("mytpp.ico")) '0
+        Me.BarManager1.Images = imlm
+        bbiMyTplusplus.ImageIndex = 0
+
+    End Sub
+#End Region
+
+#End Region
+
+
+#Region "Tasks Implementations "
+
+    Private Sub ShowNavigationMenu(ByVal IsBack As Boolean)
+
+    End Sub
+    Private Sub GotoForm(ByVal f As Form)
+        Call IsFormOpen(f.GetType, True)
+
+    End Sub
+
+    Private Sub SetInternetConnectionStatus()
+        lblInternetConnectionStatus.ForeColor = Color.Black
+        If IsConnectedToInternet() Then
+            lblInternetConnectionStatus.Image = My.Resources.Connection
+            lblInternetConnectionStatus.Text = "Connected To Internet."
+        Else
+            lblInternetConnectionStatus.Image = My.Resources.NoConnection
+            lblInternetConnectionStatus.Text = "Not Connected To Internet..."
+        End If
+    End Sub
+
+    Private Sub lblInternetUpdates_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) _
+        Handles lblInternetUpdates.MouseEnter
+        lblInternetUpdates.Font = New Font(lblInternetUpdates.Font, FontStyle.Underline)
+    End Sub
+
+    Private Sub lblInternetUpdates_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) _
+        Handles lblInternetUpdates.MouseLeave
+        lblInternetUpdates.Font = New Font(lblInternetUpdates.Font, FontStyle.Regular)
+    End Sub
+
+    Private Sub lblInternetUpdates_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblInternetUpdates.Click
+        Try
+            Dim DirPath As String = appdir & gConDownloadUpdatesDir
+            Dim clientDTLFilePath As String = DirPath & "updates.dtl"
+            If UnzipFile(clientDTLFilePath) Then
+                Dim clientInstallerPath As String = DirPath & "TPlusPlusSetup.exe"
+                File.Delete(clientDTLFilePath)
+                If File.Exists(clientInstallerPath) Then
+                    Dim answer As String = _
+                    BELMEVELMessageBox.Show("New updates for TPlusPlus were downloaded. To take effect of the updates the application restart is required." & _
+                                    vbCrLf & "Do you want to install the newly downloaded updates now ?", "Install New Updates", jkmessageboxbuttons.YesNo, jkMessageBoxIcon.Question)
+                    If answer = vsDialogReturn.VbYes Then
+                        System.Diagnostics.Process.Start(clientInstallerPath)
+                        Application.Exit()
+                    End If
+                End If
+            End If
+            lblInternetUpdates.Visible = False
+        Catch ex As Exception
+            DisplayException(ex)
+        End Try
+    End Sub
+
+    Private Sub InternetUpdates()
+        If BELMEVEL.Resources.IsConnectedToInternet() Then
+            SetInternetCheckThread()
+        End If
+    End Sub
+
+    Friend Function getPage(ByVal url As String) As String
+        Dim httpReq As HttpWebRequest
+        Dim httpResp As HttpWebResponse
+        Dim uriNew As Uri
+        Dim respStream As Stream
+        Dim strmReader As StreamReader
+        Dim sPage As String = ""
+
+        Try
+
+            uriNew = New Uri(url)  'Create Uri object.
+            httpReq = CType(WebRequest.Create(uriNew), HttpWebRequest)  'Create the request.
+            httpResp = CType(httpReq.GetResponse(), HttpWebResponse)  'Get the response 
+            respStream = httpResp.GetResponseStream  'Get the response stream
+            Dim ec As Encoding  'Use a StreamReader and Encoding objects to read the stream
+            ec = System.Text.Encoding.GetEncoding("utf-8")
+            strmReader = New StreamReader(respStream, ec)
+            sPage = strmReader.ReadToEnd  'Read the response stream
+            Return sPage
+
+        Catch exp As Exception
+        End Try
+        Return sPage
+    End Function
+
+#End Region
+
+
+#Region "Bottom Bar"
+#Region "Private Members "
+
+
+#End Region
+    <DebuggerHidden()> _
+    Private Sub InitBottomBar()
+        lblInternetConnectionStatus.Text = "Not Connected To Internet"
+    End Sub
+
+#End Region
+
+#Region "MDI Main Form Events"
+
+    Private Enum Accelerators
+        None = 0
+        Home
+        Back
+        Forward
+        ReportsGallery
+        MastersGallery
+        VouchersGallery
+        Help
+        Search
+    End Enum
+
+    Private Sub MDIMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        Try
+            Dim r As vsDialogReturn = vsDialogReturn.VbNo
+
+            r = BELMEVELMessageBox.Show(CWarnConfirmExit, CCaptionWarning, jkmessageboxbuttons.YesNo, jkMessageBoxIcon.Warning)
+            If r = vsDialogReturn.VbNo Then
+                e.Cancel = True
+            Else
+                tmrAutoBackup.Stop()
+                Dim str As String = BELMEVEL.Resources.CheckAutoRunScheduleTasks
+                If str <> "" Then
+                    Resources.WriteLogEntry(Resources.GetExceptionDetails(New Exception(str)))
+                    e.Cancel = True
+                Else
+                    e.Cancel = Not BELMEVELMessageBox.Show(cregisteruserSave, CCaptionConfirm, jkmessageboxbuttons.YesNo, jkMessageBoxIcon.Question)
+                End If
+            End If
+        Catch ex As Exception
+            DisplayException(ex)
+        End Try
+    End Sub
+    Private Sub MDIMain_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+
+        Select Case e.KeyCode
+            Case e.KeyCode.F1
+                If e.Alt And e.Control Then
+                    Call BELMEVELApplication_OnAboutForm(Nothing, Nothing)
+                ElseIf e.Control Then
+                    Call ShowHelp(BELMEVEL.Resources.CCaptionTPlusPlus)
+                End If
+            Case e.KeyCode.W
+                If e.Alt And e.Control Then
+                    Call CloseAllWiindows()
+                ElseIf e.Alt Then
+                    Call CloseActiveWindow()
+                End If
+        End Select
+    End Sub
+    Friend Sub MDIMain_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        'Get windows handle of this form
+        Try
+
+            mDBHandle = Get_DB_Handle
+            mWindowsHandle = Get_Windows_Handle(Me)
+            MdiClient1.Dock = DockStyle.None
+            MdiClient1.Location = New Point(0, 0)
+            MdiClient1.BringToFront()
+            MdiClient1.Left = 190
+
+            CheckWarnInfo()
+            CheckConnection()
+            CheckStateIndex()
+
+            CheckTaskAddMissing()
+            If mCloudDb Then CheckSyncDB(True)
+            mblnDropDatabase = False
+            CheckConfigFile()
+            SetUserFeatureSetForBELMEVEL()
+            SetClientFeatureSetForBELMEVEL()
+            CheckWritingFiles()
+            If mBELMEVELAuthorized = UserRoleAuthStatus.AllAuthorized Then
+                RegisterHotKeys()
+                ConstructAndMergeMenus()
+                Call RestoreState()
+                SyncHelpWithActiveWindow()
+                BACKUPDIR()
+                tmrAutoBackup.Interval = GetAutoBackupInterval()
+                tmrAutoBackup.Enabled = HasToAutoBackup()
+                Call SyncFirstRunPage()
+                If Not mIsBackupChecked Then
+                    mIsBackupChecked = True
+                    CheckAutoBackup()
+                End If
+                mPer = enumPermission.Granted
+            End If
+            BELMEVEL.UI.Resources.IsHomePageBlocked = False
+            LoadImagesForControls()
+            LoadCustomizations()
+            InitBottomBar()
+            SetInternetConnectionStatus()
+            If mCloudDb Then
+                SetTowerPopupStrip()
+                CheckDataSyncStatus()
+            End If
+            LoadBELMEVELUserImage()
+            Me.BarAndDockingController1.PaintStyleName = "Office2003"
+            If mCloudDb Then
+                MoneyToolbar.AddCustomButton(btnSaveLiveOffcie)
+            End If
+        Catch ex As Exception
+            Call DisplayException(ex)
+        End Try
+    End Sub
+    Private Sub RegisterHotKeys()
+
+        Dim kb As HotKey
+        'Alt R
+        kb = New HotKey(Keys.R, True, False, False, True)
+        kb.Tag = Accelerators.ReportsGallery
+        Me.RegisterHotKey(kb)
+        'Alt M
+        kb = New HotKey(Keys.M, True, False, False, True)
+        kb.Tag = Accelerators.MastersGallery
+        Me.RegisterHotKey(kb)
+        'Alt T
+        kb = New HotKey(Keys.T, True, False, False, True)
+        kb.Tag = Accelerators.VouchersGallery
+        Me.RegisterHotKey(kb)
+    End Sub
+
+    Friend Function CanNavigateAway() As Boolean
+
+    End Function
+
+    Friend Function CloseOnNavigation(ByVal index As Integer) As Boolean
+
+        Return False
+
+    End Function
+    Friend Function CloseOnNavigation() As Boolean
+        Return CloseOnNavigation(-1)
+    End Function
+
+    Private Sub ProcessNavigateCommand(ByVal accl As Accelerators)
+    End Sub
+
+    Private Sub MDIMain_MdiChildActivate(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        Cursor.Current = Cursors.WaitCursor
+        Call SyncHelpWithActiveWindow()
+        Call SetCaptions()
+        If BELMEVEL.Resources.IsConnectedToInternet Then
+            If Me.ActiveMdiChild IsNot Nothing Then
+                If Me.ActiveMdiChild Is BELMEVEL.UI.TaskTrackerForm.DefInstance Or Me.ActiveMdiChild Is BELMEVEL.UI.TowerTracker.DefInstance Then
+                    Call SetInternetCheckThread()
+                End If
+            End If
+        End If
+        Cursor.Current = Cursors.Default
+
+    End Sub
+
+    Private Sub SyncHomePage(ByVal state As Object)
+    End Sub
+
+    Private Sub SyncShortcuts()
+    End Sub
+
+    Private Sub SyncHelpWithActiveWindow()
+    End Sub
+    Private Sub MDIMain_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+
+        If Me Is DefInstance Then
+            BackupData(e)
+        Else
+            Dim r As Boolean = BELMEVELMessageBox.Show(CWarnConfirmExit, CCaptionWarning, jkmessageboxbuttons.YesNo, jkMessageBoxIcon.Question)
+            e.Cancel = r = False
+        End If
+    End Sub
+
+    Private Sub BackupData(ByVal e As System.ComponentModel.CancelEventArgs)
+        Try
+            'Closing the Database
+            Call BELMEVELLib_Tasks.FinalizingDb()
+        Catch ex As Exception
+            DisplayException(ex)
+        End Try
+    End Sub
+#End Region
+#Region "Form WndProc subroutine"
+    Protected Overrides Sub WndProc(ByRef m As Message)
+        MyBase.WndProc(m)
+
+    End Sub
+#End Region
+#Region "Save State of MDI form "
+    Private Sub SaveState()
+
+    End Sub
+#End Region
+
+    Friend Sub MoneyToolBar_HelpClick()
+        If (Not (Me.ActiveMdiChild Is Nothing)) Then
+            If (TypeOf (Me.ActiveMdiChild) Is HelpForm) Then
+                If CType(Me.ActiveMdiChild, HelpForm).ShowTOC Then
+                    CType(Me.ActiveMdiChild, HelpForm).ShowTOCForm(True)
+                    Return
+                End If
+            End If
+        End If
+        ShowHelp(CCaptionTPlusPlus)
+    End Sub
+    Friend Sub MoneyToolBar_ButtonClick(ByVal Key As String)
+        Select Case Key
+            Case "Home"
+                Call ShowHomePage(Nothing, Nothing)
+            Case "Calc"
+                Call ShowCalculator(Nothing, Nothing)
+            Case "Book"
+                Call ShowNotebook(Nothing, Nothing)
+            Case "Stamp"
+                Call ShowStamps(Nothing, Nothing)
+        End Select
+    End Sub
+
+    Private Function IsOnlyHomePageOpened() As Boolean
+        IsOnlyHomePageOpened = False
+        If MDIMain.DefInstance.MDIClientctrl IsNot Nothing Then
+            If MDIMain.DefInstance.MDIClientctrl.MdiChildren.Length <> 0 Then
+                If TypeOf (MDIMain.DefInstance.MDIClientctrl.MdiChildren(0)) Is HomePageForm Then
+                    If MDIMain.DefInstance.MDIClientctrl.MdiChildren.Length = 1 Then
+                        IsOnlyHomePageOpened = True
+                    End If
+                End If
+            End If
+        End If
+    End Function
+    Friend Sub ResetMenu(ByVal b As Boolean)
+
+        Call IsFormOpen(GetType(BELMEVEL.UI.MasterForm), True)
+        Call IsFormOpen(GetType(BELMEVEL.UI.TransactionForm), True)
+    End Sub
+
+    Private Sub AutoClosePanes(ByVal t As Type)
+
+
+    End Sub
+    Private Function ActivatePane(ByVal t As Type) As Boolean
+
+        Return False
+    End Function
+
+    Public Function TaskPane(ByVal str As String) As Boolean
+        Return False
+    End Function
+
+    Private Sub HandleBackUp(ByVal sender As BELMEVEL.Task)
+    End Sub
+
+    Private Sub HandleEmails(ByVal sender As BELMEVEL.Task)
+    End Sub
+    Private Sub HandleReminder(ByVal sender As BELMEVEL.Task, ByVal Trigger As BELMEVEL.DSTasks.TriggersRow)
+    End Sub
+
+    Private Sub HandleNotify(ByVal sender As BELMEVEL.Task, ByVal Trigger As BELMEVEL.DSTasks.TriggersRow)
+    End Sub
+
+
+    Private Sub mnuCalculator_Click(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiCalculator.ItemClick
+        Call ShowCalculator(sender, e)
+    End Sub
+
+    Private Sub mnufeatures_click(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiFeatures.ItemClick
+        Call ShowFeatures(sender, e)
+    End Sub
+
+    Private Sub mnuconfigure_click(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiConfigure.ItemClick
+        Call ShowConfigure(sender, e)
+    End Sub
+    Private Sub mnusecurity_click(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiSecurity.ItemClick
+        Call ShowSecurity(sender, e)
+    End Sub
+
+    Private Sub BarButtonItem1_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem1.ItemClick
+        If mnuPlugins.Enabled Then
+            mnuPlugins_Click(sender, e)
+        End If
+    End Sub
+
+#Region "Contextual Help"
+    Friend Sub FeaturesChanged()
+        If CInt(mPreStatus Xor mPstStatus) = 0 Then Exit Sub 'Feature status same
+        Call ConstructAndMergeMenus()
+        Call LoadHelpWindow()
+    End Sub
+    Friend Sub LoadHelpWindow()
+        Dim hf As BELMEVEL.HelpForm
+
+        hf = CType(IsFormOpen(GetType(BELMEVEL.HelpForm), False), BELMEVEL.HelpForm)
+        If hf Is Nothing Then  'Help form is closed
+            Call ShowHelp(CCaptionWelcome) 'Show help
+            If Me.bbiGettingStarted.Checked Then WinForm.OpenForms(True)
+        ElseIf hf.WindowState = FormWindowState.Minimized Then   'Help form is minimized
+            hf.WindowState = FormWindowState.Normal
+            If Me.bbiGettingStarted.Checked Then WinForm.OpenForms(True)
+        End If
+    End Sub
+#End Region
+
+#Region "Code for Main Window Paint while cluttered on it"
+
+    Private Sub MainForm_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
+        On Error GoTo eh
+
+        If DisplayMember.GetHashCode = GetMasterUpdate Then Exit Sub
+
+        e.Graphics.DrawString(DisplayMember, New Font("Captain Kirk", 12, FontStyle.Bold), Brushes.Black, (DisplayMemberX - Me.Left), (DisplayMemberY - Me.Top))
+        Me.Refresh()
+        Exit Sub
+eh:
+
+    End Sub
+#End Region
+
+
+    Protected Overrides Function ProcessDialogKey(ByVal keyData As System.Windows.Forms.Keys) As Boolean
+
+        Return False
+    End Function
+
+#Region "Shortcut link"
+    Private Sub lnkShortcut_LinkClicked(ByVal sender As System.Object, _
+            ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) _
+            Handles lnkShortcut.LinkClicked
+    End Sub
+
+#End Region
+
+#Region "MainMenu Events"
+    Private Sub mnuHelpContents_Click(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiHelpContents.ItemClick
+        Call ShowHelp(BELMEVEL.Resources.CCaptionTPlusPlus)
+    End Sub
+
+    Private Sub mnuAbout_Click(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiAbout.ItemClick
+    End Sub
+
+    Private Sub mnuPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+
+#Region "File Menu Item Events"
+    Private Sub mnuExit_Click(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiExit.ItemClick
+        'File->Exit
+        Close()
+    End Sub
+    Private Sub mnuNew_Click(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiNew.ItemClick
+    End Sub
+    Private Sub mnuOpen_Click(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiOpen.ItemClick
+    End Sub
+    Private Sub mnuClose_Click(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiClose.ItemClick
+        If Not Me.ActiveMdiChild Is Nothing Then CType(Me.ActiveMdiChild, Form).Close()
+
+    End Sub
+#End Region
+
+#Region "Timer Idle"
+    Friend Sub Idle(ByVal sender As Object, ByVal e As EventArgs)
+    End Sub
+#End Region
+
+#Region "Registered Hotkey pressed"
+    Private Sub hotKey_Pressed(ByVal sender As Object, ByVal e As Resources.HotKeyPressedEventArgs)
+        Dim accl As Accelerators
+        accl = CType(e.HotKey.Tag, Accelerators)
+        Select Case accl
+            Case Accelerators.Home
+                ShowHomePage(sender, New System.EventArgs)
+            Case Else
+                ProcessNavigateCommand(accl)
+        End Select
+    End Sub
+
+#End Region
+
+#Region "Form Closed"
+    Private Sub MDIMain_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
+        On Error GoTo eh
+
+        Exit Sub
+eh:
+        Call DisplayException(Err)
+
+    End Sub
+
+#End Region
+
+    Private Sub MDIMain_Layout(ByVal sender As Object, ByVal e As System.Windows.Forms.LayoutEventArgs) Handles MyBase.Layout
+        Call LayoutControlBar()
+
+    End Sub
+    Private Sub LayoutControlBar()
+
+        Me.ControlBar1.ParentBarPane.LockBarSize = True
+        Me.ControlBar1.SizeInfo.CaptionHeight = 20
+        Me.ParentBarItem1.BeginGroup = False
+        Me.popupMenu1.Office2003Menu = True
+    End Sub
+
+    Private Sub BarItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+#Region "Help Menu Item Events"
+    Private Sub mnuTaskPane_Activate(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiTaskPane.ItemClick
+        If Me.bbiTaskPane.Enabled Then ToggleTaskPane(True)
+    End Sub
+    Friend Sub ToggleTaskPane(ByVal show As Boolean)
+
+    End Sub
+    Private Sub MenuItem3_BeforePopup(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+
+    End Sub
+    Private Sub mnuDetectAndRepair_Activate(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiDetectAndRepair.ItemClick
+    End Sub
+    Private Sub MenuItem12_BeforePopup(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    End Sub
+
+    Private Sub mnuCheckForUpdates_Activate(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiCheckForUpdates.ItemClick
+        Call CheckForUpdates(sender, e)
+    End Sub
+
+    Private Sub bsiFile_Popup(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+    Private Sub MenuItem19_Activate(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+        Call LoadHelpWindow()
+    End Sub
+
+    Private Sub mnuSearch_Activate(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiSearch.ItemClick
+        If Me.bbiSearch.Enabled Then Call ShowTManage()
+    End Sub
+
+    Private Sub mnuGettingStarted_Activate(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiGettingStarted.ItemClick
+        Call WinForm.OpenForms(Me.bbiGettingStarted.Checked)
+    End Sub
+
+    Private Sub mnuTaskPaneHelp_Activate(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiTaskPaneHelp.ItemClick
+        Call WinForm.OpenHelpTaskPane(Me.bbiTaskPaneHelp.Checked)
+    End Sub
+
+    Private Sub BELMEVELApplication_OnAboutForm(ByVal source As Object, ByVal e As System.EventArgs) Handles BELMEVELApplication.OnAboutForm
+        If Application.OpenForms.Item(CForm_ProductInfoForm) Is Nothing Then
+        Else
+            Application.OpenForms.Item(CForm_ProductInfoForm).Activate()
+        End If
+    End Sub
+
+    Private Sub mnuContactUs_Activate(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiContactUs.ItemClick
+        OpenAURLInBrowser(MContactUsPage)
+    End Sub
+
+#End Region
+
+
+    Private Sub bbiShowHideToolbar_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiShowHideToolbar.ItemClick
+    End Sub
+
+    Private Sub beiSearch_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+
+    End Sub
+
+#Region "Tools"
+    Private Sub bsiTools_Popup(ByVal sender As Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+    Private Sub bsiDataSync_Popup(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub bbiServerMode_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    End Sub
+
+    Private Sub bbiClientMode_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    End Sub
+
+    Private Sub bbiCompactRepair_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    End Sub
+    Private Sub bbiChangeRegistration_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiChangeRegistration.ItemClick
+    End Sub
+
+    Private Sub bbiActivate_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiActivate.ItemClick
+    End Sub
+
+    Private Sub bbiModifyCompanyKey_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiModifyCompanyKey.ItemClick
+    End Sub
+
+    Private Sub bbiCompanySettings_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiCompanySettings.ItemClick
+    End Sub
+
+    Private Sub bbiClientSettings_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiClientSettings.ItemClick
+    End Sub
+
+    Private Sub bbiRepairActiveCompany_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiRepairActiveCompany.ItemClick
+    End Sub
+
+    Private Sub bsiServer_Popup(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub bbiModuleRegistration_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiModuleRegistration.ItemClick
+    End Sub
+
+    Private Sub bbiMachineKey_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiMachineKey.ItemClick
+
+    End Sub
+
+    Private Sub bbiEmailLogFile_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiEmailLogFile.ItemClick
+    End Sub
+
+    Private Sub bbiOfflineSync_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiOfflineSync.ItemClick
+    End Sub
+    Private Sub bbiPrintLablePrinting_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiPrintLablePrinting.ItemClick
+    End Sub
+
+
+#End Region
+
+    Private Sub tmrAutoBackup_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrAutoBackup.Tick
+        If HasToAutoBackup() Then
+            Call BackupData(Nothing)
+        End If
+
+    End Sub
+
+    Private Function HasToAutoBackup() As Boolean
+        HasToAutoBackup = False
+    End Function
+
+    Private Sub BCIMaster_CheckedChanged(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+        BELMEVEL.UI.MasterForm.DefInstance.ShowMultipleWindow = Me.bciMaster.Checked
+
+    End Sub
+
+    Private Sub bciTransactions_CheckedChanged(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+        BELMEVEL.UI.TransactionForm.DefInstance.ShowMultipleWindow = Me.bciTransactions.Checked
+
+    End Sub
+
+    Private Sub bciReports_CheckedChanged(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+        ReportForm.DefInstance.ShowMultipleWindow = Me.bciReports.Checked
+    End Sub
+#End Region
+#End Region
+End Class
+End Namespace

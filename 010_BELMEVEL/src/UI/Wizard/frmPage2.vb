@@ -1,0 +1,84 @@
+Imports BELMEVEL.DataAccess
+
+Namespace UI.Wizard
+
+Friend Class frmPage2
+    Inherits BELMEVEL.UI.Wizard.BaseSAPage
+    Implements Global.BELMEVEL.IWizardPage
+
+#Region " Windows Form Designer generated code "
+
+
+    Private Sub frmPage2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Text = GetApplicationTitle()
+        MyBase.HelpKeyword = MyBase.AttachHelp
+        ' Any other language keeps the designer's English labels and layout.
+        If StringLiteralEditor.Instance.GetString(StringElements.Language).Equals("Spanish") Then
+            Me.Label4.Text = "Nombre de las empresa:"
+            txtCity.Location = New Point(0, 174)
+            Me.lblPincode.Text = "Código Postal*:"
+            txtCity.Location = New Point(325, 64)
+            txtFax.Location = New Point(0, 228)
+        End If
+    End Sub
+
+#End Region
+
+    Public Function NextPage() As String Implements Global.BELMEVEL.IWizardPage.NextPage
+
+        ' Records the current language before handing over to P3.
+        Information.CollectInformation("Language", StringLiteralEditor.Instance.GetString(StringElements.Language))
+        Return "P3"
+    End Function
+
+    Public Function PreviousPage() As String Implements Global.BELMEVEL.IWizardPage.PreviousPage
+        Dim title As String = "P1"
+        Return title
+    End Function
+
+    Public Sub OnActivate() Implements Global.BELMEVEL.IWizardPage.OnActivate
+
+    End Sub
+
+    Public Function GetPageTitle() As String Implements Global.BELMEVEL.IWizardPage.GetPageTitle
+
+        Return "Create a new company"
+    End Function
+    Public Overrides Function ValidatePage() As Boolean
+        ' A name of only spaces is not empty and passes this check.
+        If Me.txtCompanyName.Text = "" Then
+            MessageBox.Show("Enter the company name.", BELMEVEL.gstrAppName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.txtCompanyName.Focus()
+            Return False
+        End If
+        ' The state code is required only while its combo is enabled; a disabled combo skips this
+        ' check.
+        If Me.cboStateCode.Enabled = True Then
+            ' Only Nothing is rejected; any other EditValue counts as chosen.
+            If cboStateCode.EditValue Is Nothing Then
+                MessageBox.Show("Enter the State code.", BELMEVEL.gstrAppName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Me.cboStateCode.Focus()
+                Return False
+            End If
+        End If
+        Return True
+    End Function
+
+    Private Sub chkUseIndianVAT_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.lblState.Enabled = Me.chkUseIndianVAT.Checked
+        Me.cboStateCode.Enabled = Me.chkUseIndianVAT.Checked
+    End Sub
+
+    Private Sub cboCountry_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+        ' Exact, case-sensitive match. Choosing India only relabels; it does not re-enable the
+        ' state controls.
+        If Me.cboCountry.Text = "India" Then
+            Me.lblPincode.Text = "Pincode"
+            Me.lblState.Text = "State"
+        Else
+            Me.cboStateCode.Enabled = False
+            Me.lblState.Enabled = False
+        End If
+    End Sub
+End Class
+End Namespace

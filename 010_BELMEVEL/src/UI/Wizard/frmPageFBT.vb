@@ -1,0 +1,50 @@
+Namespace UI.Wizard
+''' <summary>
+''' Fringe benefits tax page. Assessee category and type start empty and show their NullText
+''' prompts.
+''' </summary>
+Friend Class frmPageFBT
+    Implements IWizardPage
+
+    Public Function NextPage() As String Implements IWizardPage.NextPage
+
+    End Function
+
+    Public Function PreviousPage() As String Implements IWizardPage.PreviousPage
+        ' Back navigation goes to whatever d_Previous_page holds.
+        Return d_Previous_page
+    End Function
+
+    Public Sub OnActivate() Implements IWizardPage.OnActivate
+
+    End Sub
+
+    Public Function GetPageTitle() As String Implements IWizardPage.GetPageTitle
+        Return "FBT Details"
+    End Function
+
+    Private Sub frmPageFBT_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+    End Sub
+
+    Public Overrides Function ValidatePage() As Boolean
+
+    End Function
+
+    ''' <summary>
+    ''' InitializeComponent must run first, since every control field is Nothing until it does.
+    ''' </summary>
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+    End Sub
+
+    Private Sub cboAssesseeType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+
+    End Sub
+End Class
+End Namespace

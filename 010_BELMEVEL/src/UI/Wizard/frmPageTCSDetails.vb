@@ -1,0 +1,55 @@
+#Region "Imports"
+Imports System.Windows.Forms
+#End Region
+
+Namespace UI.Wizard
+Friend Class frmPageTCSDetails
+    Inherits BaseSAPage
+    Implements IWizardPage
+
+#Region "Constructors"
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+    End Sub
+#End Region
+
+#Region "IWizardPage implementation"
+    ''' <summary>
+    ''' The returned name is passed to CreateObject by the wizard, so it must stay a creatable type
+    ''' name.
+    ''' </summary>
+    Public Function NextPage() As String Implements IWizardPage.NextPage
+        Return "BELMEVEL.UI.Wizard.FiscalYear"
+    End Function
+
+    Public Function PreviousPage() As String Implements IWizardPage.PreviousPage
+        Return "BELMEVEL.UI.Wizard.ServiceTaxInfo"
+    End Function
+  
+    Public Sub OnActivate() Implements IWizardPage.OnActivate
+
+    End Sub
+
+    Public Function GetPageTitle() As String Implements IWizardPage.GetPageTitle
+        Return "TCS Information"
+    End Function
+
+#End Region
+
+
+    Private Sub frmPageTCSDetails_Load(ByVal sender As Object, ByVal e As EventArgs)
+    End Sub
+
+    ''' <summary>
+    ''' Always passes, so the wizard never holds the user here; the page text calls these fields
+    ''' optional.
+    ''' </summary>
+    Public Overrides Function ValidatePage() As Boolean
+        Return True
+    End Function
+End Class
+End Namespace

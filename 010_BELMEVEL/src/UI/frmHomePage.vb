@@ -1,0 +1,265 @@
+Namespace UI
+
+    ''' <summary>
+    ''' This part joins the Partial declaration in the designer file, which supplies the Form base
+    ''' and the controls. The Friend access set here applies to the whole class.
+    ''' </summary>
+    <ColorScheme(ENUM_COLORSCHEME.ThemeDefault)> _
+    Friend Class frmHomePage
+        Implements IHelp
+        Implements IWindowID
+
+#Region "Constructor"
+        Public Sub New()
+        End Sub
+
+#End Region
+
+#Region "HomePage events"
+
+        Public Sub frmHomePage_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        End Sub
+
+        Friend Sub LoadForm()
+        End Sub
+
+        ''' <summary>
+        ''' Resize also fires when the window is minimised, when the client size can be zero, so
+        ''' layout must allow that.
+        ''' </summary>
+        Private Sub frmHomePage_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+        End Sub
+
+        ''' <summary>
+        ''' Setting e.Cancel to True keeps the form open. Leave it False to let closing continue.
+        ''' </summary>
+        Private Sub frmHomePage_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+        End Sub
+
+#Region "reminder moving"
+
+        Private Sub pnlTopBar_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+        End Sub
+
+        Private Sub pnlLeftBar_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+        End Sub
+
+        Private Sub PictureBox1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+        End Sub
+
+#End Region
+
+#End Region
+
+#Region "Web Browser Handling"
+
+        ''' <summary>
+        ''' Setting e.Cancel stops this navigation before the page is requested.
+        ''' </summary>
+        Private Sub wb_Navigating(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserNavigatingEventArgs)
+        End Sub
+
+        Private Sub RefreshHomePageView(Optional ByVal documentLoading As Boolean = False)
+        End Sub
+
+        ''' <summary>
+        ''' This event can fire once per frame, so e.Url tells which document finished.
+        ''' </summary>
+        Private Sub wb_DocumentCompleted(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs)
+        End Sub
+
+#End Region
+
+#Region "New Web Browser Handling"
+
+        Private Sub wb_InternalNavigate(ByVal sender As Object, ByVal sURL As String)
+        End Sub
+
+#End Region
+
+        Public Sub ShowCustomizePopup(ByVal WID As String, ByVal e As Object)
+        End Sub
+
+        Private Sub ContextMenuStrip1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        End Sub
+
+        Private Sub lnkCustomize_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        End Sub
+
+        Private Sub OnTimerTasksA2(ByVal sender As Object, ByVal e As System.EventArgs)
+        End Sub
+
+#Region "Background Worker"
+
+        ''' <summary>
+        ''' Runs on a pool thread, so touch no controls here. Pass results out through e.Result.
+        ''' </summary>
+        Private Sub BackgroundHomePageWorker_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
+        End Sub
+
+        ''' <summary>
+        ''' Check e.Error before reading e.Result, which throws if the work failed.
+        ''' </summary>
+        Private Sub BackgroundHomePageWorker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
+        End Sub
+
+#End Region
+
+        ''' <summary>
+        ''' Also fires when the index is set in code, and with -1 when the selection is cleared.
+        ''' </summary>
+        Private Sub cboView_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        End Sub
+
+        Private Sub lnkTaskView_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        End Sub
+
+        Private Sub lnkRefresh_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        End Sub
+
+#Region "HomePage Common Tasks"
+
+        Private Sub xpCommonTasks_ItemClick(ByVal sender As System.Object, ByVal item As Dashboard.Windows.Forms.TaskItem)
+        End Sub
+
+#End Region
+
+#Region "Remove Previous User Entry after a few seconds"
+
+        Private Sub RemovePreviousUserEntry()
+        End Sub
+#End Region
+
+        Private Sub lnkChangeUser_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        End Sub
+
+        ''Load the webpage
+        Private Sub LoadWebpage()
+        End Sub
+
+        Public Sub RefreshListOfCompanies()
+        End Sub
+
+#Region "Show Recent Vouchers"
+
+        Private Sub StartRemindersThread()
+        End Sub
+
+        Private Sub SetRecentVouchersHeight()
+        End Sub
+
+        Public Sub RecentVouchersList()
+        End Sub
+
+        ''' <summary>
+        ''' Callers get Nothing, not an empty string, so test with Is Nothing before use.
+        ''' </summary>
+        Private Function QueryBlocks(ByVal sVouchersID As String) As String
+            Return Nothing
+        End Function
+
+        Private Sub FillEmptyRecentVouchersList()
+        End Sub
+
+#End Region
+
+        ''' <summary>
+        ''' An empty recordset has both BOF and EOF True, so test EOF before reading fields.
+        ''' </summary>
+        Private Sub FillRecentVouchersList(ByVal rs As ADODB.Recordset)
+        End Sub
+
+        Friend Sub RefreshHomePageViewData()
+        End Sub
+
+#Region "Cash Flow"
+        Private Sub DisplayCashFlow()
+        End Sub
+#End Region
+
+#Region "DisplayCashBankBalance"
+        Private Sub DisplayCashBankBalance()
+        End Sub
+#End Region
+
+#Region "DisplayOutstandingRecv"
+        Private Sub DisplayOutstandingRecv()
+        End Sub
+#End Region
+
+#Region "DisplayOutstandingPay"
+        Private Sub DisplayOutstandingPay()
+        End Sub
+#End Region
+
+#Region "DisplayVendorsToPayToday"
+        Private Sub DisplayVendorsToPayToday()
+        End Sub
+
+#End Region
+
+#Region "DisplayOverdueCustomersAccountList"
+        Private Sub DisplayOverdueCustomersAccountList()
+        End Sub
+
+#End Region
+
+#Region "DisplayInventoryReorderPoint"
+        Private Sub DisplayInventoryReorderPoint()
+        End Sub
+
+#End Region
+
+#Region "DisplaySalesOrdersReadyForInvoicing"
+        Private Sub DisplaySalesOrdersReadyForInvoicing()
+        End Sub
+
+#Region "DisplayMemorisedVouchers"
+        Private Sub DisplayMemorisedVouchers()
+        End Sub
+#End Region
+
+#Region "DisplayFavouriteLedgers"
+        Private Sub DisplayFavouriteLedgers()
+        End Sub
+
+#End Region
+
+#End Region
+
+#Region "ShowCommonTasks"
+
+        Private Sub ShowCommonTasksForNewCompany()
+        End Sub
+
+#End Region
+
+#Region "Help"
+        Public Sub HelpTopic() Implements IHelp.HelpTopic
+        End Sub
+
+        Public Sub Keyword() Implements IHelp.Keyword
+        End Sub
+#End Region
+
+#Region "IWindow"
+        Public Function GetWindowID() As String Implements IWindowID.GetWindowID
+            Return Nothing
+        End Function
+#End Region
+
+        Private Sub SaveHomePageSettings()
+        End Sub
+
+        ''' <summary>
+        ''' Nothing is returned rather than an empty table, so check it before reading Rows.
+        ''' </summary>
+        Private Function GetFavouriteLedgers() As DataTable
+            Return Nothing
+        End Function
+
+        Private Sub LayoutHomepage()
+        End Sub
+
+    End Class
+End Namespace

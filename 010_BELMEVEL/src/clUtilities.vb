@@ -1,0 +1,482 @@
+Imports Microsoft.Win32
+Imports System.Runtime.CompilerServices
+Imports System.Runtime.InteropServices
+
+''' <summary>
+''' This class helps us query features/components using native methods from msi.dll.
+''' </summary>
+''' <remarks></remarks>
+Public Class WIHelper
+
+    ''' <summary>
+    ''' Zero is the Win32 success code. Compare it with the Integer results of MsiConfigureFeature,
+    ''' MsiReinstallProduct, MsiEnumFeatures and MsiProvideComponent, not with the install-state
+    ''' results.
+    ''' </summary>
+    Public Const ERROR_SUCCESS As Integer = 0
+
+    Public Enum MSI_INSTALLSTATE As Integer
+        INSTALLSTATE_NOTUSED = -7
+        INSTALLSTATE_BADCONFIG = -6
+        INSTALLSTATE_INCOMPLETE = -5
+        INSTALLSTATE_SOURCEABSENT = -4
+        INSTALLSTATE_MOREDATA = -3
+        INSTALLSTATE_INVALIDARG = -2
+        INSTALLSTATE_UNKNOWN = -1
+        INSTALLSTATE_BROKEN = 0
+        INSTALLSTATE_ADVERTISED = 1
+        ''' <summary>
+        ''' ADVERTISED and REMOVED share the value 1, so a result of 1 equals both members and
+        ''' ToString shows only one of the two names. What it means depends on which call returned
+        ''' it.
+        ''' </summary>
+        INSTALLSTATE_REMOVED = 1
+        INSTALLSTATE_ABSENT = 2
+        INSTALLSTATE_LOCAL = 3
+        INSTALLSTATE_SOURCE = 4
+        INSTALLSTATE_DEFAULT = 5
+    End Enum
+
+    Public Enum MSI_REINSTALLMODE As Integer
+        ''' <summary>
+        ''' Each member is a separate bit, so modes combine with Or. For example, FILEMISSING Or
+        ''' FILEOLDERVERSION gives &amp;H6.
+        ''' </summary>
+        REINSTALLMODE_REPAIR = &H1
+        REINSTALLMODE_FILEMISSING = &H2
+        REINSTALLMODE_FILEOLDERVERSION = &H4
+        REINSTALLMODE_FILEEQUALVERSION = &H8
+        REINSTALLMODE_FILEEXACT = &H10
+        REINSTALLMODE_FILEVERIFY = &H20
+        REINSTALLMODE_FILEREPLACE = &H40
+        REINSTALLMODE_MACHINEDATA = &H80
+        REINSTALLMODE_USERDATA = &H100
+        REINSTALLMODE_SHORTCUT = &H200
+        REINSTALLMODE_PACKAGE = &H400
+    End Enum
+
+    Public Enum MSI_INSTALLMODE As Integer
+        ''' <summary>
+        ''' These are negative sentinel values, not bit flags, so they must not be combined with Or.
+        ''' </summary>
+        INSTALLMODE_NOSOURCERESOLUTION = -3
+        INSTALLMODE_NODETECTION = -2
+        INSTALLMODE_EXISTING = -1
+        INSTALLMODE_DEFAULT = 0
+    End Enum
+
+    Public Sub New()
+    End Sub
+
+    Public Shared Function IsProductInstalled(ByVal pid As String) As Boolean
+    End Function
+
+    Public Shared Function IsFeatureInstalled(ByVal pid As String, ByVal fid As String) As Boolean
+    End Function
+
+    Public Shared Function DetectAndRepair(ByVal productCode As String) As Boolean
+    End Function
+
+    Public Shared Function GetFeatures(ByVal productCode As String) As Collections.Specialized.StringCollection
+    End Function
+
+    Public Shared Function ProvideComponent(ByVal productCode As String, ByVal featureName As String, ByVal compID As String) As String
+    End Function
+
+    Public Shared Function InstallFeature(ByVal pid As String, ByVal fid As String) As Boolean
+    End Function
+
+    Public Shared Function UninstallFeature(ByVal pid As String, ByVal fid As String) As Boolean
+    End Function
+
+    ''' <summary>
+    ''' No CharSet is given, so the strings and StringBuilder buffers in these declarations marshal
+    ''' as ANSI and the ANSI entry points are bound. MsiQueryFeatureState and MsiQueryProductState
+    ''' return an install state, not an error code, so test their results against MSI_INSTALLSTATE,
+    ''' not ERROR_SUCCESS.
+    ''' </summary>
+    <DllImport("msi.dll")> _
+    Private Shared Function MsiQueryFeatureState(ByVal szProduct As String, ByVal szFeature As String) As MSI_INSTALLSTATE
+    End Function
+
+    <DllImport("msi.dll")> _
+    Private Shared Function MsiConfigureFeature(ByVal szProduct As String, ByVal szFeature As String, ByVal eInstallState As MSI_INSTALLSTATE) As Integer
+    End Function
+
+    <DllImport("msi.dll")> _
+    Private Shared Function MsiQueryProductState(ByVal szProduct As String) As MSI_INSTALLSTATE
+    End Function
+
+    <DllImport("msi.dll")> _
+    Private Shared Function MsiReinstallProduct(ByVal szProduct As String, ByVal dwReinstallMode As MSI_REINSTALLMODE) As Integer
+    End Function
+
+    ''' <summary>
+    ''' iFeatureIndex starts at zero and goes up by one per call. A result other than ERROR_SUCCESS
+    ''' means there is no feature at that index.
+    ''' </summary>
+    <DllImport("msi.dll")> _
+    Private Shared Function MsiEnumFeatures(ByVal szProduct As String, ByVal iFeatureIndex As Integer, ByVal lpFeatureBuf As System.Text.StringBuilder, ByVal lpParentBuf As System.Text.StringBuilder) As Integer
+    End Function
+
+    <DllImport("msi.dll")> _
+    Private Shared Function MsiProvideComponent(ByVal szProduct As String, ByVal szFeature As String, ByVal szComponent As String, ByVal dwInstallMode As MSI_REINSTALLMODE, ByVal lpPathBuf As System.Text.StringBuilder, ByRef pcchPathBuf As IntPtr) As Integer
+    End Function
+
+End Class
+
+''' <summary>
+''' This class wraps a Splash Window.  It hosts a form in a new thread so it can
+''' run independantly.
+''' </summary>
+''' <remarks></remarks>
+Friend Class Splasher
+
+    ' Wrapped form (of the new thread).
+    Private Shared MySplashForm As UI.frmSplash
+
+    ''' <summary>
+    ''' Our new thread.
+    ''' </summary>
+    ''' <remarks></remarks>
+    Private Shared MySplashThread As Threading.Thread
+
+    ''' <summary>
+    ''' Both fields are Shared, so the class tracks at most one splash form and one thread at a
+    ''' time, and instances add no state. Windows Forms controls may be used only from the thread
+    ''' that created them, so any access to the splash form from another thread has to go through
+    ''' Invoke.
+    ''' </summary>
+    Public Sub New()
+    End Sub
+
+    ''' <summary>
+    ''' Starts up a new Thread, hosting the form.
+    ''' </summary>
+    ''' <remarks></remarks>
+    Public Shared Sub ShowThread()
+    End Sub
+
+    ''' <summary>
+    ''' Called from our Thread.  Holds showing the form.
+    ''' </summary>
+    ''' <remarks></remarks>
+    Public Shared Sub Show()
+    End Sub
+
+    ''' <summary>
+    ''' Kills our form and thread.
+    ''' </summary>
+    ''' <remarks></remarks>
+    Public Shared Sub Close()
+    End Sub
+
+    ''' <summary>
+    ''' Displays the status on the wrapped form.
+    ''' </summary>
+    ''' <value></value>
+    ''' <returns></returns>
+    ''' <remarks></remarks>
+    Public Shared Property Status() As String
+        Get
+        End Get
+        Set(ByVal Value As String)
+        End Set
+    End Property
+
+End Class
+
+Friend Class WindowFactory
+
+    ''' <summary>
+    ''' Shared, so one voucher-mode flag applies to every caller.
+    ''' </summary>
+    Private Shared IsVoucherMode As Boolean
+
+    Public Sub New()
+    End Sub
+
+    ''' <summary>
+    ''' The first five parameters are ByRef and their values may come back changed, so pass
+    ''' variables if the updated values are needed afterwards.
+    ''' </summary>
+    Friend Shared Sub LoadVoucherEntry(ByRef VoucherTypeName As String, ByRef VoucherTypeAbbr As String, ByRef VoucherTypeID As Integer, ByRef IsInvoice As Boolean, ByRef SortPosition As Integer, ByVal IsAccountingMode As Boolean, Optional ByVal useManufacturingExcise As Boolean = False, Optional ByVal userAbbr As [String] = "")
+    End Sub
+
+    Friend Shared Sub SetAppNormalAppShutDown()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the About box.
+    ''' </summary>
+    ''' <remarks></remarks>
+    Friend Shared Sub ShowAboutBox()
+    End Sub
+
+    Friend Shared Sub ShowTransferClosingBalancesWizard()
+    End Sub
+
+    Friend Shared Sub ShowPickATask()
+    End Sub
+
+    Friend Shared Function ShowSecutiryProfiles() As Boolean
+    End Function
+
+    ''' <summary>
+    ''' Closes all tool windows, except the company info window.  It is used in 
+    ''' backup action.
+    ''' </summary>
+    ''' <remarks></remarks>
+    Private Shared Sub CloseWindows()
+    End Sub
+
+    Friend Shared Function ShowBackupWindow() As Boolean
+    End Function
+
+    Friend Shared Sub ShowTaskBasedHomePage()
+    End Sub
+
+    Friend Shared Sub ShowSetupAssistant(Optional ByVal bAlter As Boolean = False)
+    End Sub
+
+    Friend Shared Sub ShowFeatures(Optional ByVal TabIndex As Integer = 0)
+    End Sub
+
+    Friend Shared Sub ShowConfigure(Optional ByVal TabIndex As Integer = 0)
+    End Sub
+
+    Friend Shared Sub AccessDenied()
+    End Sub
+
+End Class
+
+Friend Class AppStartupMode
+    Inherits NiniHelper
+
+    Public Sub New()
+        MyBase.New(Nothing)
+    End Sub
+
+    Public Sub Startup()
+    End Sub
+
+    Public Sub Shutdown()
+    End Sub
+
+End Class
+
+Friend Class BackupSettings
+    Inherits NiniHelper
+
+    Public Sub New()
+        MyBase.New(Nothing)
+    End Sub
+
+    Public Property LastBackupDate() As DateTime
+        Get
+        End Get
+        Set(ByVal Value As DateTime)
+        End Set
+    End Property
+
+    Public Function WasBackupTaken() As Boolean
+    End Function
+
+    Public Property BackupLocation() As String
+        Get
+        End Get
+        Set(ByVal Value As String)
+        End Set
+    End Property
+
+    Public Property ShowBackupWizardWelcomePage() As Boolean
+        Get
+        End Get
+        Set(ByVal Value As Boolean)
+        End Set
+    End Property
+
+    Public Property ShowRestoreWizardWelcomePage() As Boolean
+        Get
+        End Get
+        Set(ByVal Value As Boolean)
+        End Set
+    End Property
+
+    Public Property AutoBackup() As Boolean
+        Get
+        End Get
+        Set(ByVal Value As Boolean)
+        End Set
+    End Property
+
+    Public Property BackupInterval() As Integer
+        Get
+        End Get
+        Set(ByVal Value As Integer)
+        End Set
+    End Property
+
+End Class
+
+Namespace My
+
+    ''' <summary>
+    ''' This class is a wrapper to connect application with TPPNET help.
+    ''' </summary>
+    ''' <remarks></remarks>
+    Friend Class Help
+
+        ''' <summary>
+        ''' Declared inside Namespace My, so this class is reached as My.Help next to the other My
+        ''' members.
+        ''' </summary>
+        Public Sub New()
+        End Sub
+
+        Public Shared Sub ShowHelpForActiveWindow()
+        End Sub
+
+        Public Shared Sub ShowTopic(ByVal topic As String)
+        End Sub
+
+        Public Shared Sub SearchTopic(ByVal topic As String)
+        End Sub
+
+        Public Shared Sub ShowHelpFromWindowID(ByVal id As String)
+        End Sub
+
+    End Class
+
+End Namespace
+
+Namespace Net
+
+    ''' <summary>
+    ''' Each INTERNET_ constant is a separate bit of the flags result, so test them with And. A
+    ''' flags value of 3 means both MODEM and LAN are set.
+    ''' </summary>
+    Friend Class InternetGetConnectedState
+
+        Public Const INTERNET_CONNECTION_MODEM As Long = 1
+        Public Const INTERNET_CONNECTION_LAN As Long = 2
+        Public Const INTERNET_CONNECTION_PROXY As Long = 4
+        Public Const INTERNET_CONNECTION_MODEM_BUSY As Long = 8
+        Public Const INTERNET_RAS_INSTALLED As Long = 16
+        Public Const INTERNET_CONNECTION_OFFLINE As Long = 32
+        Public Const INTERNET_CONNECTION_CONFIGURED As Long = 64
+
+        ''' <summary>
+        ''' ExactSpelling binds exactly this entry point, with no A or W suffix added. SetLastError
+        ''' keeps the Win32 error for Marshal.GetLastWin32Error after a failed call. dwReserved is
+        ''' reserved and must be zero.
+        ''' </summary>
+        <DllImport("wininet", EntryPoint:="InternetGetConnectedState", CharSet:=System.Runtime.InteropServices.CharSet.Ansi, SetLastError:=True, ExactSpelling:=True)> _
+        Public Shared Function InternetGetConnectedState(ByRef dwFlags As Long, ByVal dwReserved As Long) As Long
+        End Function
+
+        Public Sub New()
+        End Sub
+
+        Public Function IsNetConnectViaLAN() As Boolean
+        End Function
+
+        Public Function IsNetConnectViaModem() As Boolean
+        End Function
+
+        Public Function IsNetConnectViaProxy() As Boolean
+        End Function
+
+        Public Function IsNetConnectOnline() As Boolean
+        End Function
+
+        Public Function IsNetRASInstalled() As Boolean
+        End Function
+
+        Public Function GetNetConnectString() As String
+        End Function
+
+    End Class
+
+End Namespace
+
+Friend Module Globals
+    ''' <summary>
+    ''' Module fields are shared by the whole application, so there is one Tasks, one HomePage and
+    ''' one HelpPane at a time.
+    ''' </summary>
+    Public Tasks As ScheduledTasks
+    Public ApplicationPath As String
+    Public HomePage As BELMEVEL.UI.frmHomePage
+    Public HelpPane As BELMEVEL.UI.TaskPane.frmHelpDLG
+
+    Friend Sub ResetSkin()
+    End Sub
+
+    Public Function GetResPath(ByVal resName As String) As String
+    End Function
+End Module
+
+
+Module modEventHandlers
+
+    Friend Sub NavigateToURL(ByVal URL As String)
+    End Sub
+
+    Friend Sub CloseAllChildWindows()
+    End Sub
+
+    Friend Sub CloseAllChildWindows(ByVal key As Integer)
+    End Sub
+
+    Private Sub SetMainWindowTitle()
+    End Sub
+
+    Public Sub CompanyCol_AfterCompanyShutDown(ByVal key As Integer)
+    End Sub
+
+    Public Sub CompanyCol_LoadHomePage()
+    End Sub
+
+    Public Sub CompanyCol_ShowHelp()
+    End Sub
+
+    Public Sub CompanyCol_UpdateActiveForm()
+    End Sub
+
+    ''' <summary>
+    ''' A call with a single argument always binds this public overload. The private overload also
+    ''' takes the split parameters.
+    ''' </summary>
+    Public Function Navigate(ByVal sURL As String) As Object
+    End Function
+
+    ''' <summary>
+    ''' shouldReturn is ByRef so the command can tell its caller whether to stop. CompanyCommand and
+    ''' ReportsCommand use the same rule.
+    ''' </summary>
+    Private Function OpenCommand(ByRef shouldReturn As Boolean) As Object
+    End Function
+
+    Private Sub BackupCommand()
+    End Sub
+
+    Private Sub RestoreCommand()
+    End Sub
+
+    Private Sub ImportCommand()
+    End Sub
+
+    Private Function CompanyCommand(ByVal sParams() As String, ByRef shouldReturn As Boolean) As Object
+    End Function
+
+    Private Function ReportsCommand(ByVal sURL As String, ByRef shouldReturn As Boolean) As Object
+    End Function
+
+    Private Sub VouchersCommand(ByVal sParams() As String)
+    End Sub
+
+    Private Function Navigate(ByVal sURL As String, ByVal sParams() As String) As Object
+    End Function
+
+End Module

@@ -1,0 +1,48 @@
+Imports BELMEVEL.Reports
+
+<ReportAddIn( _
+  "Bank Transactions", "", "SmartList", "Vouchers", _
+  "4b9c7e81-e4ec-4cfe-a896-efcdcda0fd55", "1", "Valnerex" _
+  )> _
+Public Class BankTransactions
+  Inherits BaseSmartListItem
+
+  Public Overrides Function Name() As String
+      Return Nothing
+  End Function
+
+  ''' <summary>
+  ''' Returns a new, empty list on every call, so a caller that adds to it never changes later
+  ''' results.
+  ''' </summary>
+  Protected Function getSortedColumns() As List(Of Reports.SortInfo)
+      Dim columns As New List(Of Reports.SortInfo)
+      Return columns
+  End Function
+
+  Public Overrides ReadOnly Property SortedColumns() As System.Collections.Generic.List(Of Reports.SortInfo)
+      Get
+          Return Me.getSortedColumns()
+      End Get
+  End Property
+
+  Public Overrides Function Section() As String
+      Return Nothing
+  End Function
+
+  Public Overrides Function UniqueIdentifier() As String
+      Return Nothing
+  End Function
+
+  ''' <summary>
+  ''' Built anew on each read. The only summary is the row count placeholder, captioned Count.
+  ''' </summary>
+  Public Overrides ReadOnly Property SummaryItems() As System.Collections.Generic.List(Of Reports.SummaryItem)
+      Get
+          Dim items As New List(Of Reports.SummaryItem)
+          items.Add(New Reports.SummaryItem(Reports.BaseTwoDimensionalReport.CountPlaceholder, "Count"))
+          Return items
+      End Get
+  End Property
+
+End Class

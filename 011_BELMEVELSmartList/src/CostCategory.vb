@@ -1,0 +1,30 @@
+Imports BELMEVEL.Reports
+''' <summary>
+''' Filed under Masters. The GUID is this list's fixed identifier, so keep it unique across the
+''' add-ins.
+''' </summary>
+<ReportAddInAttribute("Cost Category", "", "SmartList", "Masters", "4fa72593-90f0-4d3e-bd29-7ab294e75ad4", "1", "Valnerex")> _
+Public Class CostCategory
+    Inherits BaseSmartListItem
+    Public Sub New()
+    End Sub
+    Public Overrides Function Name() As String
+        Return Nothing
+    End Function
+    Protected Function getSortedColumns() As System.Collections.Generic.List(Of Reports.SortInfo)
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' This passes through getSortedColumns, which gives Nothing, so the cost-category list has
+    ''' no sort order.
+    ''' </summary>
+    Overrides ReadOnly Property SortedColumns() As System.Collections.Generic.List(Of BELMEVEL.Reports.SortInfo)
+        Get
+            Return getSortedColumns()
+        End Get
+    End Property
+    Public Overrides Function UniqueIdentifier() As String
+        Return Nothing
+    End Function
+End Class

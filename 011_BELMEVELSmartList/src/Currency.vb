@@ -1,0 +1,30 @@
+Imports BELMEVEL.Reports
+''' <summary>
+''' Filed under Masters. The GUID is the fixed identifier of the currency list and must stay
+''' unique.
+''' </summary>
+<ReportAddInAttribute("Currency", "", "SmartList", "Masters", "9a573ecd-0d9f-4b6f-b01f-e7733f8fe864", "1", "Valnerex")> _
+Public Class Currency
+    Inherits BaseSmartListItem
+    Public Sub New()
+    End Sub
+    Public Overrides Function Name() As String
+        Return Nothing
+    End Function
+    Protected Function getSortedColumns() As System.Collections.Generic.List(Of Reports.SortInfo)
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' This returns getSortedColumns, currently Nothing, so the currency list supplies no sort
+    ''' order.
+    ''' </summary>
+    Overrides ReadOnly Property SortedColumns() As System.Collections.Generic.List(Of BELMEVEL.Reports.SortInfo)
+        Get
+            Return getSortedColumns()
+        End Get
+    End Property
+    Public Overrides Function UniqueIdentifier() As String
+        Return Nothing
+    End Function
+End Class

@@ -1,0 +1,30 @@
+Imports BELMEVEL.Reports
+''' <summary>
+''' Filed under Masters. The GUID is the fixed identifier of the godowns list and must stay
+''' unique.
+''' </summary>
+<ReportAddInAttribute("Godowns", "", "SmartList", "Masters", "64cc418b-5745-4f81-b38b-3024efdd54a1", "1", "Valnerex")> _
+Public Class Godown
+    Inherits BaseSmartListItem
+    Public Sub New()
+    End Sub
+    Public Overrides Function Name() As String
+        Return Nothing
+    End Function
+    Protected Function getSortedColumns() As System.Collections.Generic.List(Of Reports.SortInfo)
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' This delegates to getSortedColumns, which returns Nothing, so the godowns list supplies
+    ''' no sort order.
+    ''' </summary>
+    Overrides ReadOnly Property SortedColumns() As System.Collections.Generic.List(Of BELMEVEL.Reports.SortInfo)
+        Get
+            Return getSortedColumns()
+        End Get
+    End Property
+    Public Overrides Function UniqueIdentifier() As String
+        Return Nothing
+    End Function
+End Class

@@ -1,0 +1,31 @@
+Imports BELMEVEL.Reports
+
+''' <summary>
+''' Filed under Masters. The GUID is this list's fixed identifier and must stay unique across
+''' the add-ins.
+''' </summary>
+<ReportAddInAttribute("Ledger", "", "SmartList", "Masters", "ccd0fe0a-8ab1-450e-8a3e-f4dffb068894", "1", "Valnerex")> _
+Public Class Ledger
+    Inherits BaseSmartListItem
+    Public Sub New()
+    End Sub
+    Public Overrides Function Name() As String
+        Return Nothing
+    End Function
+    Protected Function getSortedColumns() As System.Collections.Generic.List(Of Reports.SortInfo)
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' This returns whatever getSortedColumns gives, which is Nothing, so the ledger list
+    ''' supplies no sort order.
+    ''' </summary>
+    Overrides ReadOnly Property SortedColumns() As System.Collections.Generic.List(Of BELMEVEL.Reports.SortInfo)
+        Get
+            Return getSortedColumns()
+        End Get
+    End Property
+    Public Overrides Function UniqueIdentifier() As String
+        Return Nothing
+    End Function
+End Class

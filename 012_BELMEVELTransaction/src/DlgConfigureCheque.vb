@@ -1,0 +1,3 @@
+Partial Class DlgConfigureCheque
+
+End Class

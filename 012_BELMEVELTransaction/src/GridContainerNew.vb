@@ -1,0 +1,646 @@
+Option Explicit On 
+
+Imports System.Xml
+Imports DRADEREL
+Imports System.Drawing.Printing
+
+Partial Public Class GridContainerNew : Implements IDisposable
+
+    Public IVP As IVoucherPrint
+    Public Factory As VoucherPrintFactory
+    Friend WithEvents pd As VoucherPrintDocument
+    Public Options As VoucherPrintOptions
+    Private WithEvents xpp As frmPrintPreview
+    Private iVoucherId As Integer
+    Dim mht As Hashtable
+    
+    Dim mSVGWidth As Integer
+
+    Dim lMargin As Double
+    Dim rMargin As Double
+    Dim tMargin As Double
+    Dim bMargin As Double
+    Dim mWidth As Integer
+
+    Friend WithEvents gridControl1 As Syncfusion.Windows.Forms.Grid.GridControl
+    Friend WithEvents gridControl2 As Syncfusion.Windows.Forms.Grid.GridControl
+    Friend WithEvents gridControl3 As Syncfusion.Windows.Forms.Grid.GridControl
+    Private disposedValue As Boolean = False        ' To detect redundant calls
+
+    Private hSVG, fSVG As String
+
+#Region " Public methods/proeprties "
+    Sub New(ByVal printFactory As VoucherPrintFactory)
+        InitializeComponent()
+        iVoucherId = printFactory.PrintID
+        Factory = printFactory
+        Options = printFactory.PrintOptions
+        mht = GetInvoiceParameters(Factory.PrintDefinitionDetailsID)
+
+    End Sub
+
+    Private Sub InitializeComponent()
+        Me.gridControl1 = New Syncfusion.Windows.Forms.Grid.GridControl
+        Me.gridControl2 = New Syncfusion.Windows.Forms.Grid.GridControl
+        Me.gridControl3 = New Syncfusion.Windows.Forms.Grid.GridControl
+
+    End Sub
+
+    ' Invokes when CallerApp calls Dispose
+    Protected Overridable Sub Dispose(ByVal disposing As Boolean)
+        If Not Me.disposedValue Then
+            If disposing Then
+                ' Releasing the managed resources.
+                If Not (gridControl1 Is Nothing) Then gridControl1 = Nothing
+                If Not (gridControl2 Is Nothing) Then gridControl2 = Nothing
+                If Not (gridControl3 Is Nothing) Then gridControl3 = Nothing
+
+            End If
+        End If
+        Me.disposedValue = True
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ' To be able to use the Using function
+        Dispose(True)
+        GC.SuppressFinalize(Me)
+    End Sub
+
+    Public Property HeaderSvg() As String
+        Get
+            Return hSVG
+        End Get
+        Set(ByVal Value As String)
+            hSVG = Value
+        End Set
+    End Property
+
+    Public Property FooterSvg() As String
+        Get
+            Return fSVG
+        End Get
+        Set(ByVal Value As String)
+            fSVG = Value
+        End Set
+    End Property
+    Public Property SVGWidth() As Integer
+        Get
+            Return mSVGWidth
+        End Get
+        Set(ByVal Value As Integer)
+            mSVGWidth = Value
+        End Set
+    End Property
+#End Region
+
+    Private Sub RemoveUnwantedNodes(ByRef doc As XmlDocument, ByVal id As String)
+        Dim tRows As XmlNodeList
+        tRows = doc.SelectNodes("svg/g/g/g")
+        Dim sBatch As String = "<td keyword=""batch"""
+        Dim sBillwise As String = "<td keyword=""billwise"""
+        Dim sCosting As String = "<td keyword=""costing"""
+        Dim sTaxing As String = "<td keyword=""taxing"""
+        Dim sInterest As String = "<td keyword=""interest"""
+        Dim sParty As String = "<td keyword=""supplyplace""/>"
+
+        If id.ToLower() = "batch" Then
+            sBatch = sBatch.ToLower()
+        ElseIf id.ToLower() = "billwise" Then
+            sBillwise = sBillwise.ToLower()
+            sParty = sParty.ToLower()
+        ElseIf id.ToLower() = "costing" Then
+            sCosting = sCosting.ToLower()
+        ElseIf id.ToLower() = "interestdetails" Then
+            sInterest = sInterest.ToLower()
+        ElseIf id.ToLower() = "taxingdetails" Then
+            sTaxing = sTaxing.ToLower()
+        End If
+        Dim tRow As XmlNode
+
+        For Each tRow In tRows
+            If tRow.OuterXml.ToLower.StartsWith(sBatch) Or _
+                tRow.OuterXml.ToLower().StartsWith(sBillwise) Or _
+                tRow.OuterXml.Tolower.StartsWith(sCosting) Or _
+                tRow.OuterXml.Tolower.StartsWith(sInterest) Or _
+                tRow.OuterXml.Tolower.StartsWith(sTaxing) Or _
+                tRow.OuterXml.Tolower.StartsWith(sParty) Then
+            End If
+        Next
+    End Sub
+
+    Private Function HeaderX(ByVal svg As String) As String
+        Return svg
+    End Function
+
+    Private Function FooterX(ByVal svg As String) As String
+        Return svg
+    End Function
+
+    Friend Sub Reset()
+        LoadData()
+    End Sub
+
+    Friend Sub CalculateMargins()
+        Dim fX, fY As Decimal
+        Dim lmarginX, lmarginY As Decimal
+        Dim bmarginX, bmarginY As Decimal
+        Dim rmarginX, rmarginY As Decimal
+        Dim tmarginX, tmarginY As Decimal
+
+
+        fX = pd.DefaultPageSettings.PrinterResolution.X
+        fY = pd.DefaultPageSettings.PrinterResolution.Y
+
+        lmarginX = (CDec(mht("leftmargin")) / 254) * fX
+        lmarginY = (CDec(mht("leftmargin")) / 254) * fY
+
+        bmarginX = (CDec(mht("bottommargin")) / 254) * fX
+        bmarginY = (CDec(mht("bottommargin")) / 254) * fY
+
+        rmarginX = (CDec(mht("rightmargin")) / 254) * fX
+        rmarginY = (CDec(mht("rightmargin")) / 254) * fY
+
+        tmarginX = (CDec(mht("topmargin")) / 254) * fX
+        tmarginY = (CDec(mht("topmargin")) / 254) * fY
+
+        pd.Voucher_PageMargins = New Printing.Margins(CInt(lmarginX), CInt(rmarginX), _
+        CInt(tmarginX), CInt(bmarginY))
+    End Sub
+
+    Friend Sub PageSetup()
+        'If current printer does not have the pagesize defined as per the printdefinition or template borq_stdpagesize then the default to A4 size
+        Dim dPSize As Printing.PaperSize
+        Dim bFound As Boolean = False
+
+        For Each dPSize In pd.PrinterSettings.PaperSizes
+            If dPSize.PaperName = CStr(mht("pagesize")) Then
+                bFound = True
+                Exit For
+            End If
+        Next
+        Dim width As Single
+        Dim height As Single
+        If bFound = False Or mht("pagesize") Is Nothing Then
+            width = CSng(mht("width")) / 254 * 72
+            height = CSng(mht("height")) / 254 * 72
+            pd.Voucher_PageOrientation = PageOrientation.Landscape
+
+            pd.DefaultPageSettings.PaperSize = New PrintGridDocPaperSize(pd.DefaultPageSettings.PaperSize.Kind, width, height)
+            Exit Sub
+        End If
+
+        pd.DefaultPageSettings.PaperSize = dPSize
+
+    End Sub
+
+    Public Sub GetTemplateParameters(ByVal FileName As String)
+
+    End Sub
+
+    Private Sub Preview()
+        'Set Orientation and paper source before processing svg
+        '"portrait/letter Part 0" error happens "Load data" page name should not be same as Page Size(A4/a5/A3/Letter)
+        CalculateMargins()
+        SetPageInfo()
+        ApplyInvoiceTemplates(pd)
+    End Sub
+
+    Private Sub ApplyInvoiceTemplatesForDirectPrint()
+
+        Dim GridSvg As String
+        Dim ti As TemplateInfo
+        Dim template As XmlTemplate
+        Dim invoiceTI As TemplateInfo
+        'For Custom Page height get values from pretemplate onload
+        invoiceTI = CType(aTi(PAGETI), TemplateInfo)
+        Dim prec As Integer
+        If invoiceTI.TemplateSettings.Exists("precision") Then
+            Integer.TryParse(invoiceTI.TemplateSettings("precision").Value, prec)
+        Else
+            prec = CStr(UtilityLib.GetAppSettings("vouchernumeric"))
+        End If
+
+        If mvtDetails.AllowDecimal Then
+            If CType(aTi(PRETI), TemplateInfo).TemplateSettings.Exists("numeric") AndAlso CInt(CType(aTi(PRETI), TemplateInfo).TemplateSettings("numeric").Value) > 0 Then
+                prec = CInt(CType(aTi(PRETI), TemplateInfo).TemplateSettings("numeric").Value)
+            End If
+            'For direct Print we should not set landscape and Portrait
+            If mht("pagesize").ToString <> "" Then
+                pd.DefaultPageSettings.PaperSize = New PrintGridDocPaperSize(pd.DefaultPageSettings.PaperSize.Kind, CSng(mht("width")), CSng(mht("height")))
+            End If
+        Else
+            If Not invoiceTI Is Nothing AndAlso invoiceTI.TemplateSettings.Exists("precision") Then
+                'For direct Print we should not set landscape and Portrait
+                pd.DefaultPageSettings.PaperSize = New PrintGridDocPaperSize(pd.DefaultPageSettings.PaperSize.Kind, CSng(invoiceTI.TemplateSettings("width").Value), CSng(invoiceTI.TemplateSettings("height").Value))
+            End If
+        End If
+
+
+        Options.displayqty = Not (CType(aTi(DTI), TemplateInfo)("DisplayQuantity").Value = "0")
+        Options.valuation = CInt(CType(aTi(DTI), TemplateInfo)("Valuation").Value)
+        Options.altqtydisp = CInt(CType(aTi(DTI), TemplateInfo)("AltQtyDisp").Value)
+        Options.ShowActualBilled = (CType(aTi(DTI), TemplateInfo)("ShowActualBilled").Value <> "0")
+        Options.Precision = CInt(CType(aTi(DTI), TemplateInfo)("Precision").Value)
+        Options.Numeric = prec
+        Options.hideUnderline = CStr(CType(aTi(DTI), TemplateInfo)("HideUnderline").Value)
+        Options.bShowZeroAmount = CStr(CType(aTi(DTI), TemplateInfo)("ShowZeroAmountFields").Value) Or mvtDetails.PrintZeroAmount
+        Options.bShowZeroQty = CStr(CType(aTi(DTI), TemplateInfo)("ShowZeroQtyFields").Value) Or mvtDetails.PrintZeroQty
+        If CType(aTi(DTI), TemplateInfo)("PrintZoom").Value <> "" Then
+            pd.DefaultPageSettings.PrinterResolution.X = CInt(CType(aTi(DTI), TemplateInfo)("PrintZoom").Value)
+            pd.DefaultPageSettings.PrinterResolution.Y = CInt(CType(aTi(DTI), TemplateInfo)("PrintZoom").Value)
+        End If
+
+
+        GridSvg = HeaderX(CType(aTi(HTI), TemplateInfo)("SVGTemplate").Value)
+        mSVGWidth = gridControl3.Width
+        ti = CType(aTi(CTI), TemplateInfo)
+        template = New XmlTemplate(gridControl3, CType(aTi(CTI), TemplateInfo)("SVGTemplate").Value, mvtDetails)
+        template.ProcessRows()
+
+        GridSvg = FooterX(CType(aTi(FTI), TemplateInfo)("SVGTemplate").Value)
+    End Sub
+
+    Private Sub ApplyTemplatesEorExtraCopies(ByVal info As TemplateInfo)
+        Dim Template As TemplateInfo
+        'For Extra Copies as per templates should apply all settings.
+        ApplyTemplates(info, pd)
+    End Sub
+
+    Private Sub ApplyVoucherForDirectPrint()
+        Dim invoiceTI As TemplateInfo
+        invoiceTI = CType(aTi(PAGETI), TemplateInfo)
+        Dim prec As Integer
+        If invoiceTI.TemplateSettings.Exists("precision") Then
+            Integer.TryParse(invoiceTI.TemplateSettings("precision").Value, prec)
+        Else
+            prec = CStr(UtilityLib.GetAppSettings("vouchernumeric"))
+        End If
+
+        If mvtDetails.AllowDecimal Then
+            If CType(aTi(PRETI), TemplateInfo).TemplateSettings.Exists("numeric") AndAlso CInt(CType(aTi(PRETI), TemplateInfo).TemplateSettings("numeric").Value) > 0 Then
+                prec = CInt(CType(aTi(PRETI), TemplateInfo).TemplateSettings("numeric").Value)
+            End If
+            If (mht.ContainsKey("orientation")) Then
+            End If
+            If mht("pagesize").ToString <> "" Then
+                pd.DefaultPageSettings.PaperSize = New PrintGridDocPaperSize(pd.DefaultPageSettings.PaperSize.Kind, CSng(mht("width")), CSng(mht("height")))
+            End If
+        Else
+            If Not invoiceTI Is Nothing AndAlso invoiceTI.TemplateSettings.Exists("precision") Then
+                pd.DefaultPageSettings.PaperSize = New PrintGridDocPaperSize(pd.DefaultPageSettings.PaperSize.Kind, CSng(invoiceTI.TemplateSettings("width").Value), CSng(invoiceTI.TemplateSettings("height").Value))
+            End If
+        End If
+
+        Options.displayqty = Not (CType(aTi(DTI), TemplateInfo)("DisplayQuantity").Value = "0")
+        Options.valuation = CInt(CType(aTi(DTI), TemplateInfo)("Valuation").Value)
+        Options.altqtydisp = CInt(CType(aTi(DTI), TemplateInfo)("AltQtyDisp").Value)
+        Options.ShowActualBilled = (CType(aTi(DTI), TemplateInfo)("ShowActualBilled").Value <> "0")
+        Options.Precision = CInt(CType(aTi(DTI), TemplateInfo)("Precision").Value)
+        Options.Numeric = prec
+        Options.hideUnderline = CStr(CType(aTi(DTI), TemplateInfo)("HideUnderline").Value)
+        Options.bShowZeroAmount = CStr(CType(aTi(DTI), TemplateInfo)("ShowZeroAmountFields").Value) Or mvtDetails.PrintZeroAmount
+        Options.bShowZeroQty = CStr(CType(aTi(DTI), TemplateInfo)("ShowZeroQtyFields").Value) Or mvtDetails.PrintZeroQty
+    End Sub
+
+    Public Sub DirectPrint(Optional ByVal bHasCalledAfterSave As Boolean = False)
+        CalculateMargins()
+
+        LoadData(bHasCalledAfterSave)
+        SetPageInfo()
+
+
+        ApplyVoucherForDirectPrint()
+
+
+        ApplyInvoiceTemplatesForDirectPrint()
+
+        If pd.voucherHeight > 0 Then
+            Dim frm1 As New frmCustomPageHeight
+            Dim res As DialogResult = frm1.ShowDialog()
+        End If
+
+        ApplyTemplatesEorExtraCopies(aTi(1))
+
+    End Sub
+
+    Public Sub DirectPrint(ByVal info As TemplateInfo)
+        CalculateMargins()
+
+        SetPageInfo()
+
+
+        ApplyVoucherForDirectPrint()
+
+
+        ApplyInvoiceTemplatesForDirectPrint()
+
+
+        'For Extra Copies as per templates should apply all settings.
+        ApplyTemplatesEorExtraCopies(info)
+
+    End Sub
+
+    <Obsolete()> _
+    Private Sub Apply()
+        CalculateMargins()
+
+        Dim GridSvg As String
+        Dim ti As TemplateInfo
+
+        Dim template As XmlTemplate
+        GridSvg = HeaderX(CType(aTi(HTI), TemplateInfo)("SVGTemplate").Value)
+        mSVGWidth = gridControl3.Width
+        ti = CType(aTi(CTI), TemplateInfo)
+        'For Splitting Custom template new code.
+        template = New XmlTemplate(gridControl3, CType(aTi(CTI), TemplateInfo)("SVGTemplate").Value, mvtDetails)
+
+        template.ProcessRows()
+
+        GridSvg = FooterX(CType(aTi(FTI), TemplateInfo)("SVGTemplate").Value)
+
+        LoadData()
+    End Sub
+
+    Friend Sub LoadData(Optional ByVal bHasCalledAfterSave As Boolean = False)
+        Dim VP As IVoucherPrint = Factory.CreateInstance
+        Options.HasCalledAfterSave = bHasCalledAfterSave
+
+        VP.PrintVoucher(gridControl1, gridControl2, gridControl3, Options)
+
+    End Sub
+
+    Private Function RenderSVG(ByVal g As Graphics, ByVal svg As String) As Integer
+    End Function
+
+    Private Sub pd_PaintHeader(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs, ByRef headerHeight As Single) Handles pd.PaintHeader
+
+    End Sub
+
+    Private Sub pd_PaintFooter(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs, ByRef footerHeight As Single) Handles pd.PaintFooter
+    End Sub
+    Public Function GetMultiPageFooterSvg() As String
+        If mvtDetails.ShowCustomFooterOnLastPage Then
+            Try
+                Dim invoice As DRADEREL.Voucher
+                Dim template As XmlTemplate
+                Dim doc As XmlDocument
+                Dim grd As GridControlNew = gridControl3
+                If grd Is Nothing Then Exit Function
+                doc = New XmlDocument
+
+                Dim path As String
+
+                invoice = CType(aTi(VTI), TemplateInfo)("voucher").Value
+                grd.InvalidateGrid()
+                Return grd.ControlText
+            Catch ex As Exception
+            End Try
+        End If
+    End Function
+
+    Private Function GetSVGDocumnetHeight(ByVal svg As String) As Integer
+    End Function
+
+    Private Function GetSVGDocumentWidth(ByVal svg As String) As Integer
+    End Function
+
+#Region "Margin /PageSetup"
+    Private Sub GetMargins()
+        Dim fX, fY As Decimal
+        Dim dMarginX, dMarginY As Decimal
+
+        fX = pd.DefaultPageSettings.PrinterResolution.X
+        fY = pd.DefaultPageSettings.PrinterResolution.Y
+
+        dMarginX = (CDec(mht("leftmargin")) / 254) * fX
+        dMarginY = (CDec(mht("bottommargin")) / 254) * fY
+        lMargin = CDec(mht("leftmargin"))
+        rMargin = CDec(mht("rightmargin"))
+        tMargin = CDec(mht("topmargin"))
+        bMargin = CDec(mht("bottommargin"))
+
+        pd.Voucher_PageMargins = New Printing.Margins(CInt(dMarginX), CInt(dMarginX), CInt(dMarginY), CInt(dMarginY))
+
+    End Sub
+
+
+    Private Sub pd_MeasureHeaderWidth(ByVal sender As Object, ByRef width As Single) Handles pd.MeasureHeaderWidth
+    End Sub
+
+    Private Sub pd_MeasureHeaderHeight(ByVal sender As Object, ByRef height As Single) Handles pd.MeasureHeaderHeight
+    End Sub
+
+    Private Sub pd_MeasureFooterHeight(ByVal sender As Object, ByRef height As Single) Handles pd.MeasureFooterHeight
+    End Sub
+#End Region
+
+
+    Private Sub ActualDimensions(ByRef xPos As Decimal, ByRef yPos As Decimal)
+
+    End Sub
+
+    Private Sub xpp_getdocument(ByVal sender As Object, ByRef pd2 As VoucherPrintDocument) Handles xpp.getdocument
+    End Sub
+
+    Public Sub Launch()
+        ' Moved to CallerApp.vb
+    End Sub
+
+    Friend Function svgReplacement(ByVal svg As String) As String
+    End Function
+
+#Region "Painting Methods Only"
+    Friend Sub Print()
+        Dim res As DialogResult
+        Dim invoiceTI As TemplateInfo
+        'For Custom Page height get values from pretemplate onload
+        invoiceTI = CType(aTi(PAGETI), TemplateInfo)
+        Dim prec As Integer
+        If invoiceTI.TemplateSettings.Exists("precision") Then
+            Integer.TryParse(invoiceTI.TemplateSettings("precision").Value, prec)
+        Else
+            prec = CStr(UtilityLib.GetAppSettings("vouchernumeric"))
+        End If
+
+        If mvtDetails.AllowDecimal Then
+            If CType(aTi(PRETI), TemplateInfo).TemplateSettings.Exists("numeric") AndAlso CInt(CType(aTi(PRETI), TemplateInfo).TemplateSettings("numeric").Value) > 0 Then
+                prec = CInt(CType(aTi(PRETI), TemplateInfo).TemplateSettings("numeric").Value)
+            End If
+            '"portrait/letter Part 0" error happens "Load data" page name should not be same as Page Size(A4/a5/A3/Letter)
+            If mht("pagesize").ToString <> "" Then
+                pd.DefaultPageSettings.PaperSize = New PrintGridDocPaperSize(pd.DefaultPageSettings.PaperSize.Kind, CSng(mht("width")), CSng(mht("height")))
+            End If
+        Else
+            If Not invoiceTI Is Nothing AndAlso invoiceTI.TemplateSettings.Exists("precision") Then
+                pd.DefaultPageSettings.PaperSize = New PrintGridDocPaperSize(pd.DefaultPageSettings.PaperSize.Kind, CSng(invoiceTI.TemplateSettings("width").Value), CSng(invoiceTI.TemplateSettings("height").Value))
+            End If
+        End If
+
+
+        Options.displayqty = Not (CType(aTi(DTI), TemplateInfo)("DisplayQuantity").Value = "0")
+        Options.valuation = CInt(CType(aTi(DTI), TemplateInfo)("Valuation").Value)
+        Options.altqtydisp = CInt(CType(aTi(DTI), TemplateInfo)("AltQtyDisp").Value)
+        Options.ShowActualBilled = (CType(aTi(DTI), TemplateInfo)("ShowActualBilled").Value <> "0")
+        Options.Precision = CInt(CType(aTi(DTI), TemplateInfo)("Precision").Value)
+        Options.Numeric = prec
+        Options.hideUnderline = CStr(CType(aTi(DTI), TemplateInfo)("HideUnderline").Value)
+        Options.bShowZeroAmount = CStr(CType(aTi(DTI), TemplateInfo)("ShowZeroAmountFields").Value) Or mvtDetails.PrintZeroAmount
+        Options.bShowZeroQty = CStr(CType(aTi(DTI), TemplateInfo)("ShowZeroQtyFields").Value) Or mvtDetails.PrintZeroQty
+        If CType(aTi(DTI), TemplateInfo)("PrintZoom").Value <> "" Then
+            pd.DefaultPageSettings.PrinterResolution.X = CInt(CType(aTi(DTI), TemplateInfo)("PrintZoom").Value)
+            pd.DefaultPageSettings.PrinterResolution.Y = CInt(CType(aTi(DTI), TemplateInfo)("PrintZoom").Value)
+        End If
+
+        Dim grd As GridControlNew = gridControl3
+        If grd Is Nothing Then Exit Sub
+        grd.Controls.Clear()
+
+        If mvtDetails.ShowCustomFooterOnLastPage Then
+            GetMultiPageFooterSvg()
+        End If
+
+        If doDosPrinting() = True Then
+            Exit Sub
+        End If
+
+    End Sub
+
+
+    Private Function ConvertStringToCPI(ByVal value As String) As Integer
+        If value = "10" Then
+            Return 3 'c10cpi
+        ElseIf value = "12" Then
+            Return 4 'c12cpi
+        ElseIf value = "17" Then
+            Return 5 'c17cpi
+        End If
+
+        ' Other cases
+        Return 4 'c12cpi
+    End Function
+
+    Friend Function doDosPrinting() As Boolean
+        Dim printer As String = mht("printer").ToString()
+        Dim bndp As New UtilityLibForms.NetworkDrives.ByteOutputNetworkDriveProvider()
+        Dim driveMappedResult As Int32 = bndp.MapDrive(printer)
+        If driveMappedResult <> 0 Then
+            Dim svg = String.Empty
+            Dim ev As New PrintGridDocEventArgs
+            ev.PageDomDocument = Factory.PrintDocumentDom
+            If gridControl3 IsNot Nothing AndAlso gridControl3.RowCount = 1 Then
+                Dim custTI As TemplateInfo = aTi(CTI)
+                If custTI IsNot Nothing AndAlso custTI.TemplateSettings.Exists("SVGTemplate") AndAlso Not String.IsNullOrEmpty(custTI.TemplateSettings.Item("SVGTemplate").Value) Then
+                    svg = custTI.TemplateSettings("SVGTemplate").Value
+                    custTI.Selected = True
+                End If
+            Else
+                Dim tts As TemplateToString = CType(Factory.CreateInstance, TemplateToString)
+                tts.PrintVoucher(gridControl1, gridControl2, gridControl3, Options)
+                svg = tts.Output
+            End If
+            If Not String.IsNullOrEmpty(mht("DosATags")) Then
+                svg = PrintGridDoc.RemoveKeywords(svg, mht("DosATags").ToString())
+            Else
+                svg = PrintGridDoc.RemoveKeywords(svg)
+            End If
+            DOSUTILITYLib.DosUtility.md(printer)
+            ev.PageDomDocument.LoadXml(svg)
+            Dim cpiTag = ev.PageDomDocument.SelectSingleNode("//*/a:print_cpi", ev.NamespaceManager)
+            If cpiTag IsNot Nothing AndAlso cpiTag.Attributes IsNot Nothing AndAlso cpiTag.Attributes("nodename") IsNot Nothing Then
+                DOSUTILITYLib.DosUtility.cpi(ConvertStringToCPI(cpiTag.Attributes("nodename").Value))
+                Dim cpiTag17 = ev.PageDomDocument.SelectNodes("//*[local-name()='update' and @fromid='print_cpi']/..", ev.NamespaceManager)
+                If cpiTag17 IsNot Nothing AndAlso cpiTag17.Count > 0 Then
+                    For Each cpitagNode As XmlNode In cpiTag17
+                        cpitagNode.ParentNode.RemoveChild(cpitagNode)
+                    Next
+                End If
+            End If
+            Dim softComp = ev.PageDomDocument.SelectSingleNode("//*/a:print_snormal", ev.NamespaceManager)
+            DOSUTILITYLib.DosUtility.selectCartimex()
+            DOSUTILITYLib.DosUtility.print(PrintGridDoc.CleanSVG(ev.PageDomDocument))
+            DOSUTILITYLib.DosUtility.selectCartimex()
+            bndp.Unmap()
+            Return True
+        End If
+        Return False
+    End Function
+    Friend Sub ShowPrintDialog(ByVal doc As PrintDocument)
+        Dim printDialog As New PrintDialog()
+
+        doc.DefaultPageSettings.Margins = pd.DefaultPageSettings.Margins
+
+        printDialog.UseEXDialog = True
+        printDialog.Document = doc
+        printDialog.AllowSomePages = True
+
+        printDialog.Document = pd
+        If printDialog.ShowDialog() = DialogResult.OK Then
+            pd.Print()
+        End If
+
+    End Sub
+
+    Friend Sub ShowPrintDialog()
+        ShowPrintDialog(pd)
+    End Sub
+#End Region
+
+End Class
+
+Public Class VoucherPrintDocument
+    Inherits System.Drawing.Printing.PrintDocument
+
+    Public Header As Syncfusion.Windows.Forms.Grid.GridControl
+    Public Details As Syncfusion.Windows.Forms.Grid.GridControl
+    Public Footer As Syncfusion.Windows.Forms.Grid.GridControl
+    Public FooterStartPosition As Integer
+    Public mCurrentPage As Integer
+    Public TotalPage As Integer
+    Public mFooterHeight As Integer
+    Public mDetailsHeight As Integer
+    Public mDetailsRowPerPage As ArrayList
+    Public useTemplate As Boolean
+    Public mWidth As Integer
+    Public mRepeatedRows As Integer
+    Public mTemplateParameters As TemplateParameters
+    Public voucherHeight As Single
+
+    Public Event PaintHeader(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs, ByRef headerHeight As Single)
+    Public Event PaintFooter(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs, ByRef footerHeight As Single)
+    Public Event MeasureHeaderHeight(ByVal sender As Object, ByRef height As Single)
+    Public Event MeasureFooterHeight(ByVal sender As Object, ByRef height As Single)
+    Public Event MeasureHeaderWidth(ByVal sender As Object, ByRef width As Single)
+
+    Private Function PaintGrid(ByVal grd As Syncfusion.Windows.Forms.Grid.GridControl, ByVal g As Graphics, ByVal X As Integer, ByVal Y As Integer, ByVal bDetails As Boolean) As Integer
+        Return 0
+    End Function
+
+    Private Function GetRepeatedRows() As Integer
+        Return 0
+    End Function
+
+    Private Sub ResetRowHeights(ByVal grd As Syncfusion.Windows.Forms.Grid.GridControl)
+    End Sub
+
+    Private Sub PrintBitmap(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    End Sub
+
+    Private Function CalculateTotalPageCount(ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) As Integer
+        Return 0
+    End Function
+
+    Private Sub _QueryPageSettings(ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs)
+    End Sub
+
+    Private Sub _PrintPage(ByVal ev As System.Drawing.Printing.PrintPageEventArgs)
+    End Sub
+
+    Private Sub VoucherPrintDocument_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs)
+    End Sub
+
+    Private Sub VoucherPrintDocument_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    End Sub
+
+    Private Sub VoucherPrintDocument_EndPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs)
+    End Sub
+End Class

@@ -1,0 +1,187 @@
+Imports UtilityLibrary
+Imports DRADEREL
+
+''' <summary>
+''' Keeps the voucher type abbreviation given at construction. Only the constructor assigns it.
+''' </summary>
+Friend Class VoucherFactory
+
+    Private msVoucherTypeAbbr As String
+
+    Public Sub New(ByVal sVoucherTypeAbbr As String)
+        msVoucherTypeAbbr = sVoucherTypeAbbr
+    End Sub
+
+    ''' <summary>
+    ''' Returns the interface, so callers do not depend on a concrete provider class.
+    ''' </summary>
+    Public Function CreateDataProvider() As IVoucherDataProvider
+
+    End Function
+
+End Class
+
+''' <summary>
+''' Shared base for voucher data providers. It holds the cache, the single-entry flag and the color
+''' helpers.
+''' </summary>
+Friend MustInherit Class BaseVoucherDataProvider
+
+    ''' <summary>
+    ''' No explicit values, so White is 0, Yellow 1, Green 2 and Blue 3. Reordering the members
+    ''' changes those numbers.
+    ''' </summary>
+    Protected Enum ColorList
+        White
+        Yellow
+        Green
+        Blue
+    End Enum
+
+    Protected Cache As BELMEVEL.Cache.CacheManager
+
+    ''' <summary>
+    ''' False until set, so providers start out in double-entry mode.
+    ''' </summary>
+    Protected bIsSingleEntryMode As Boolean
+
+    Protected Function GetEndOfListQuery() As String
+
+    End Function
+
+    Protected Function GetStartColor(ByVal cl As ColorList) As Color
+
+    End Function
+
+    Protected Function GetEndColor(ByVal cl As ColorList) As Color
+
+    End Function
+
+    Protected Function GetDataTable(ByVal sSQL As String) As DataTable
+
+    End Function
+
+End Class
+
+''' <summary>
+''' Payment voucher data provider. Its interface members match those of VoucherReceipt.
+''' </summary>
+Friend Class VoucherPayment
+    Inherits BaseVoucherDataProvider
+    Implements IVoucherDataProvider
+
+    Private nvc As Hashtable
+
+    Private Function GetQueryForFirstCrLedgerCombo(ByVal CurrencyID) As DataTable
+
+    End Function
+
+    Private Function GetQueryForFirstDrLedgerCombo(ByVal currencyid) As DataTable
+
+    End Function
+
+    ''' <summary>
+    ''' iRow and CurrencyID are 0 when omitted.
+    ''' </summary>
+    Public Function GetDataForFirstLedgerCombo(ByVal sDrCr As String, Optional ByVal iRow As Integer = 0, Optional ByVal CurrencyID As Integer = 0) As DataTable Implements IVoucherDataProvider.GetDataForFirstLedgerCombo
+
+    End Function
+
+    Public Function GetDataForSecondLedgerCombo(ByVal sDrCr As String, Optional ByVal iRow As Integer = 0, Optional ByVal CurrencyID As Integer = 0) As DataTable Implements IVoucherDataProvider.GetDataForSecondLedgerCombo
+
+    End Function
+
+    Public Function IsFirstEntryDr() As Boolean Implements IVoucherDataProvider.IsFirstEntryDr
+
+    End Function
+
+    Public Function IsSecondRowDrCrFixed() As Boolean Implements IVoucherDataProvider.IsSecondRowDrCrFixed
+
+    End Function
+
+    Public Function GetColor1() As System.Drawing.Color Implements IVoucherDataProvider.GetColor1
+
+    End Function
+
+    Public Function GetColor2() As System.Drawing.Color Implements IVoucherDataProvider.GetColor2
+
+    End Function
+
+    Public Sub SetMode(ByVal bIsSingleEntry As Boolean) Implements IVoucherDataProvider.SetMode
+
+    End Sub
+
+    ''' <summary>
+    ''' Hashtable keys and values are Object, so readers must cast what they take out.
+    ''' </summary>
+    Public Property ExtraData() As Hashtable Implements IVoucherDataProvider.ExtraData
+        Get
+        End Get
+        Set(ByVal value As Hashtable)
+        End Set
+    End Property
+
+    Public Sub ClearCache() Implements IVoucherDataProvider.ClearCache
+
+    End Sub
+
+End Class
+
+''' <summary>
+''' Receipt voucher data provider with the same interface members as VoucherPayment.
+''' </summary>
+Friend Class VoucherReceipt
+    Inherits BaseVoucherDataProvider
+    Implements IVoucherDataProvider
+
+    Private Function GetQueryForFirstCrLedgerCombo(ByVal CurrencyID As Integer) As DataTable
+
+    End Function
+
+    Private Function GetQueryForFirstDrLedgerCombo(ByVal CurrencyID As Integer) As DataTable
+
+    End Function
+
+    Public Function GetDataForFirstLedgerCombo(ByVal sDrCr As String, Optional ByVal iRow As Integer = 0, Optional ByVal CurrencyID As Integer = 0) As DataTable Implements IVoucherDataProvider.GetDataForFirstLedgerCombo
+
+    End Function
+
+    ''' <summary>
+    ''' iRow and CurrencyID are 0 when omitted.
+    ''' </summary>
+    Public Function GetDataForSecondLedgerCombo(ByVal sDrCr As String, Optional ByVal iRow As Integer = 0, Optional ByVal CurrencyID As Integer = 0) As DataTable Implements IVoucherDataProvider.GetDataForSecondLedgerCombo
+
+    End Function
+
+    Public Function IsFirstEntryDr() As Boolean Implements IVoucherDataProvider.IsFirstEntryDr
+
+    End Function
+
+    Public Function IsSecondRowDrCrFixed() As Boolean Implements IVoucherDataProvider.IsSecondRowDrCrFixed
+
+    End Function
+
+    Public Function GetColor1() As System.Drawing.Color Implements IVoucherDataProvider.GetColor1
+
+    End Function
+
+    Public Function GetColor2() As System.Drawing.Color Implements IVoucherDataProvider.GetColor2
+
+    End Function
+
+    Public Sub SetMode(ByVal bIsSingleEntry As Boolean) Implements IVoucherDataProvider.SetMode
+
+    End Sub
+
+    Public Property ExtraData() As Hashtable Implements IVoucherDataProvider.ExtraData
+        Get
+        End Get
+        Set(ByVal value As Hashtable)
+        End Set
+    End Property
+
+    Public Sub ClearCache() Implements IVoucherDataProvider.ClearCache
+
+    End Sub
+
+End Class

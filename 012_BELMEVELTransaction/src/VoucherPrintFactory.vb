@@ -1,0 +1,98 @@
+#Region "Imports"
+Imports System.Data
+Imports System.Drawing.Printing
+Imports Microsoft.VisualBasic
+Imports System.Windows.Forms
+Imports Syncfusion.Windows.Forms.Grid
+Imports BELMEVEL.Reports
+#End Region
+
+Public Class VoucherPrintFactory
+    Public voucherTypeDetail As VoucherTypeDetails
+    Public config As VoucherPrintOptions
+    Public PageSettings As PageSettings
+    Public VouchersID As Integer
+    Public PrintInVoucherFormat As Boolean
+    Public voucher As DRADEREL.Voucher
+
+    Private dtBankDetails As DataTable
+    Public mTemplateParameters As TemplateParameters
+
+    ''' <summary>
+    ''' No constructor stores its arguments, so VouchersID, voucher and voucherTypeDetail keep their
+    ''' defaults until the caller sets them.
+    ''' </summary>
+    Public Sub New(ByVal iVouchersID As Integer)
+        MyBase.New()
+    End Sub
+
+    Public Sub New(ByVal iVouchersID As Integer, ByVal inv As DRADEREL.Voucher)
+        MyBase.New()
+    End Sub
+
+    Public Sub New(ByVal iVouchersID As Integer, ByVal inv As DRADEREL.Voucher, ByVal VT As VoucherTypeDetails)
+
+        MyBase.New()
+
+    End Sub
+
+    Private Sub SetTemplateParameters()
+
+    End Sub
+
+    Private Sub GetTemplateParameters(ByVal FileName As String)
+
+    End Sub
+
+    Private Function GetVoucherPrintOptions() As VoucherPrintOptions
+
+        Return Nothing
+
+    End Function
+
+
+    Public Sub SavePageSettings(ByVal ps As PageSettings, Optional ByVal Flag As Boolean = False)
+
+    End Sub
+
+    Private Function LoadPageSettings() As PageSettings
+
+        Return Nothing
+    End Function
+
+    Private Sub SaveVoucherPrintOptions(ByVal options As VoucherPrintOptions)
+
+    End Sub
+
+    ''' <summary>
+    ''' No Return statement, so the result is 0.
+    ''' </summary>
+    Private Function GetBankLedgerID() As Integer
+
+    End Function
+
+    ''' <summary>
+    ''' Always DialogResult.None, which is neither OK nor Cancel.
+    ''' </summary>
+    Public Function ShowConfigurationDialog() As DialogResult
+        Return DialogResult.None
+    End Function
+
+    Public Sub ShowPreviewDialog()
+    End Sub
+
+    ''' <summary>
+    ''' A call to Print with no argument binds to this public overload, because the private
+    ''' TemplateInfo overload needs an argument.
+    ''' </summary>
+    Public Sub Print(Optional ByVal bHasCalledAfterSave As Boolean = False)
+    End Sub
+
+    Private Sub Print(ByVal info As TemplateInfo)
+    End Sub
+
+    Public Sub doPrintingForExtraCopies()
+    End Sub
+    Private Sub GetDocument(ByVal sender As Object, ByRef pd As SVGPrintDocument)
+    End Sub
+End Class

@@ -1,0 +1,974 @@
+Imports System.ComponentModel
+Imports BELMEVEL.BL.AccountsVoucher
+Imports DRADEREL
+Imports BELMEVEL.ApplicationGlobal
+Imports Transactions.TransactionGlobal
+Imports log4net
+Imports BELMEVEL.Reports
+Imports DAL
+
+<ColorScheme(ENUM_COLORSCHEME.Lawn)>
+Public Class frmAdditionalCostOfPurchase
+    Inherits BELMEVEL.Transaction.frmVoucherBase
+    Implements ITransaction, ITrackFeatures, IShortcutKeys, IWindowID
+
+
+    Private OldVoucher As DRADEREL.GeneralVoucher
+    Private sWID As String
+    Private drMultiplier As Integer
+    Private voucher As DRADEREL.GeneralVoucher
+
+#Region "Constructor"
+    ''' <summary>
+    ''' The base constructor has already run, so inherited controls such as btnPreview exist.
+    ''' gVoucherType is set before InitializeComponent adds this form's own controls.
+    ''' </summary>
+    Public Sub New(ByVal WindowID As String)
+
+        Me.gVoucherType = EnumVoucherType.CostOfPurchase
+        Me.btnPreview.ImageIndex = 11
+        ' This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        ' Handed back unchanged by GetWindowID.
+        Me.sWID = WindowID
+
+    End Sub
+
+
+#End Region
+
+    ''' <summary>
+    ''' Ctrl+Enter is caught at form level before the focused control sees it. Returning True marks
+    ''' it handled, so no control, including the narration memo, also acts on it.
+    ''' </summary>
+    Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
+        If keyData = (Keys.Control Or Keys.Enter) Then
+            Me.PreviewVoucher()
+            Return True
+        End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
+    End Function
+
+    Private Sub frmQuickPayments_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            ' In the designer the form is hosted without the running application, so loading data
+            ' here would fail.
+            If Me.DesignMode Then Exit Sub
+            Me.SetLanguage()
+            Dim sEvent As String = "Load"
+            Log.Log("ENTER " + sEvent, ELoglevel.LDEBUG)
+
+            ApplyDevexSkin(True, EnumVoucherType.CostOfPurchase)
+
+
+            Me.RefreshForm()
+            ' False keeps the grid as it is; only other callers reset it and restore default
+            ' column widths.
+            Me.FillData(False)
+            ' Called directly because no Handles clause wires this handler. Sender and e are
+            ' Nothing here, so the handler must never read them.
+            Me.cboCurrency_SelectedValueChanged(Nothing, Nothing)
+            Log.Log("EXIT " + sEvent, ELoglevel.LDEBUG)
+        Catch ex As Exception
+            ' Errors are logged and shown, and the form stays open in whatever state loading
+            ' reached.
+            DAL.ERR_HANDLER.WriteError(ex)
+            Me.ShowMessageBoxError("Form Load failed.")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Both date controls are configured with the same "tabPayment" setting, so they behave alike.
+    ''' </summary>
+    Protected Sub ConfigureDateControls()
+        ConfigureDateControl(Me.dtPaymentDate, "tabPayment")
+        ConfigureDateControl(Me.dtFilterDate, "tabPayment")
+    End Sub
+
+    Private Sub ExecuteOnlyOnce()
+
+        Try
+
+            Dim sEve As String = "frmQuickPayments.ExecuteOnlyOnce"
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+
+            Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+    End Sub
+
+    Private Sub FillPaymentAccount()
+
+        Try
+            Dim sEve As String = "frmQuickPayments.FillPaymentAccount"
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+
+            Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
+
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+    End Sub
+
+    Private Sub FillPartyAccount()
+
+        Try
+            Dim sEve As String = "frmQuickPayments.FillPartyAccount"
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+
+            Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
+
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+    End Sub
+
+    Private Sub FillAppropriate()
+        Try
+            Dim sEve As String = "frmQuickPayments.FillAppropriate"
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+
+            Common.FillComboFromDT(Me.cboAppropriateBy, Common.GetLookup_ProductCategory())
+
+            Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+    End Sub
+
+    Private Sub FillProject()
+        Try
+            Dim sEve As String = "frmQuickPayments.FillProject"
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+
+            Common.FillComboFromDT(Me.cboProject, Common.GetLookup_Project())
+
+            Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+    End Sub
+    Private Sub FillCurrency()
+        Try
+            Dim sEve As String = "frmQuickPayments.FillCurrency"
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+
+            Common.FillComboFromDT(Me.cboCurrency, Common.GetLookupCurrency())
+            ' Set after the list is filled so that the value 0 can match an entry in the new data
+            ' source.
+            Me.cboCurrency.SelectedValue = 0
+
+            Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+    End Sub
+
+    Private Sub GridLoad()
+        Try
+            Dim sEve As String = "frmQuickPayments.GridLoad"
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+
+            FillPartyAccount()
+
+            ConfigureGridCostGridColumn(Me.grd, Me.meNarration)
+
+
+            Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+            Me.ShowMessageBoxError("Failed to load the grid.")
+        End Try
+    End Sub
+
+
+    ''' <summary>
+    ''' ResetGrid defaults to True. The inner Catch records errors through ERR_HANDLER, while the
+    ''' outer one only writes the message at debug level.
+    ''' </summary>
+    Private Sub FillData(Optional ByVal ResetGrid As Boolean = True)
+        Try
+            Dim sEvent As String = "Filldata"
+            Log.Log("ENTER " + sEvent, ELoglevel.LDEBUG)
+            Try
+
+                If ResetGrid Then
+                    If Me.grd IsNot Nothing Then
+                        Me.grd.Reset()
+                        Me.grd.DefaultColWidths()
+                    End If
+                End If
+
+                '-----------------------------------------------------------------------------------------------------
+                ' Clear all the filters
+                '-----------------------------------------------------------------------------------------------------
+                Me.dtFilterDate.DateValue = Common.LAST_DAY_NEXT_YEAR
+
+                '-----------------------------------------------------------------------------------------------------
+                ' Set default appropriate
+                '-----------------------------------------------------------------------------------------------------
+                Me.cboAppropriateBy.LookUpType = Common.Defination.enumLookUp.ProductCategory
+
+                Log.Log("Calling RefreshForm", ELoglevel.LDEBUG)
+
+                Log.Log("EXIT " + sEvent, ELoglevel.LDEBUG)
+
+            Catch ex As Exception
+                DAL.ERR_HANDLER.WriteError(ex)
+            End Try
+        Catch ex As Exception
+            Log.Log("ERROR" + ex.Message, ELoglevel.LDEBUG)
+        End Try
+
+
+    End Sub
+
+    Protected Overrides Sub Delete()
+        Dim VoucherMasterID As Integer
+        Log.Log(">>ENTER Delete 1", ELoglevel.LDEBUG)
+
+        Try
+            Dim dtBefore As Date = System.DateTime.Now
+
+            ' The ID lookup runs before the confirmation, so it happens even if the user then
+            ' declines. It is skipped when ADDITIONAL_COST_OF_PURCHASE_DB is off.
+            If ApplicationGlobal.ADDITIONAL_COST_OF_PURCHASE_DB Then
+                VoucherMasterID = Common.GetIDByVoucherNo(EnumVoucherType.CostOfPurchase.GetHashCode, Me.txtVoucherNo.Text, "Delete", sFormID.Trim)
+            End If
+
+            Dim NwResult As DialogResult
+            ' Only Yes continues; both No and Cancel exit before anything is deleted.
+            NwResult = New BELMEVEL.UI.DialogBoxExtended().ShowConfirmationExtended(Le("Do you want to delete?"), Le("Delete Voucher"), MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
+            If NwResult = Windows.Forms.DialogResult.Yes Then
+
+                Dim pb As New frmProgress
+                pb.Text = Le("Deleting Voucher...")
+                pb.SetMessage(Le("Deleting voucher..."))
+                pb.Show()
+                pb.Refresh()
+                pb.SetProgress(2)
+            Else
+                Exit Sub
+            End If
+            ' The voucher is identified by the text in txtVoucherNo together with CInt(Me.ID), so
+            ' both must still describe the loaded voucher. A non-numeric ID throws into the Catch,
+            ' which leaves the form open.
+            Common.DeleteVoucher(Me.txtVoucherNo.Text, "FromDeleteVoucher", CInt(Me.ID), Me.sFormID.Trim, EnumVoucherType.CostOfPurchase)
+            Me.FormClosing()
+            Me.Close()
+            Dim dtAfter As Date = System.DateTime.Now
+
+            ' Timing is logged only when the delete succeeds; any failure jumps to the Catch and
+            ' skips it.
+            Log.Log(System.String.Concat("TRACE : Time required to Delete a ADDITIONAL COST OF PURCHASE voucher to master database: ", dtAfter - dtBefore), ELoglevel.LINFO)
+
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+        Log.Log(">>EXIT Delete 1", ELoglevel.LDEBUG)
+    End Sub
+
+    Private Sub DeleteFromPurchaseVoucherInvoice()
+        Try
+
+            Dim sEve As String = "frmQuickPayments.DeleteFromPurchaseVoucherInvoice"
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+
+        End Try
+    End Sub
+
+    Private Sub DeleteFromPurchaseVoucher(ByVal v As IGeneralVoucher, ByVal EnteredAmount As Decimal, ByVal bIsCompleted As Boolean, ByVal VouchersID As Integer)
+        Try
+            Dim sEve As String = "frmQuickPayments.DeleteFromPurchaseVoucher"
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+
+            Dim dtBefore As Date = System.DateTime.Now
+            Dim dtAfter As Date = System.DateTime.Now
+            Log.Log(System.String.Concat("TRACE : Time required to delete a Purchase voucher to master database: ", dtAfter - dtBefore), ELoglevel.LINFO)
+
+            Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+    End Sub
+
+    Private Sub DeleteFromPurchaseInvoice(ByVal v As IInvoiceVoucher, ByVal EnteredAmount As Decimal, ByVal bIsCompleted As Boolean, ByVal VouchersID As Integer)
+        Try
+            Dim sEve As String = "frmQuickPayments.DeleteFromPurchaseInvoice"
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+
+            Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+    End Sub
+
+    Private Sub DisplayNewVoucherNumber()
+        Try
+            Dim iVoucherNo As Integer
+
+
+            Me.ShowNewVoucherNumber()
+
+            Me.txtVoucherNo.Text = CStr(iVoucherNo)
+            Log.Log("frmVoucherBase : DisplayNewVoucherNumber() : ID :" & iVoucherNo, ELoglevel.LDEBUG)
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+            Exit Sub
+        End Try
+    End Sub
+
+    Protected Overloads Sub EmptyFill()
+        Try
+            dtPaymentDate.DateValue = Common.LAST_DAY_NEXT_YEAR
+
+            Me.cboPaymentAccount.SelectedValue = ApplicationGlobal.vbNullString
+            Me.cboPartyAccount.SelectedValue = ApplicationGlobal.vbNullString
+
+            Me.chkOptional.Checked = False
+
+            Me.cboProject.SelectedValue = ApplicationGlobal.vbNullString
+            ' The narration is made read-only on every cleared voucher.
+            Me.meNarration.Properties.ReadOnly = True
+
+            Me.meNarration.Text = ApplicationGlobal.vbNullString
+
+
+            ' Selects the value of the first currency row, so the currency list must already hold
+            ' at least one row.
+            Me.cboCurrency.SelectedValue = Me.cboCurrency.Properties.GetDataSourceValue(Me.cboCurrency.Properties.ValueMember, 0)
+
+
+            Me.txtChequeNo.Text = ApplicationGlobal.vbNullString
+
+            Me.txtNameOnCheque.Text = ApplicationGlobal.vbNullString
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+
+    End Sub
+    ''' <summary>
+    ''' Routes ITransaction.EmptyFill to this form's EmptyFill, which is declared Overloads and so
+    ''' is not reached through a base-class reference.
+    ''' </summary>
+    Private Sub ITransaction_EmptyFill() Implements ITransaction.EmptyFill
+        EmptyFill()
+    End Sub
+    Protected Overrides Sub Save()
+        Dim VoucherMasterID As Integer
+        Log.Log(">>ENTER Save 1", ELoglevel.LDEBUG)
+        Try
+            Dim dtBefore As Date = System.DateTime.Now
+
+            ' The ID lookup runs before validation and only when ADDITIONAL_COST_OF_PURCHASE_DB is
+            ' on.
+            If ApplicationGlobal.ADDITIONAL_COST_OF_PURCHASE_DB Then
+                VoucherMasterID = Common.GetIDByVoucherNo(EnumVoucherType.CostOfPurchase.GetHashCode, Me.txtVoucherNo.Text, "Save", sFormID.Trim)
+            End If
+            ' Moving focus to the narration makes the control being edited raise its Leave and
+            ' Validating events, so its pending value is committed before isvalidcntrls reads the
+            ' controls.
+            Me.meNarration.Focus()
+            ' A True result sets the CANCEL state and closes the form; a False result leaves it
+            ' open for correction.
+            If Me.isvalidcntrls() = True Then
+
+
+                Log.Log("There are no blank rows to save.", ELoglevel.LDEBUG)
+                ChangeState(belmevel_Transaction_Enumerations.ENUM_STATE.CANCEL)
+                Me.FormClosing()
+                Me.Close()
+
+            End If
+
+
+
+
+            Dim dtAfter As Date = System.DateTime.Now
+
+            ' Logged whether or not the controls were valid.
+            Log.Log(System.String.Concat("TRACE : Time required to save a Cost Order voucher to master database: ", dtAfter - dtBefore), ELoglevel.LINFO)
+
+        Catch ex As Exception
+            ' The stack trace goes to the debug log and the error to ERR_HANDLER; nothing is shown
+            ' to the user.
+            Log.Log("ERROR:" + ex.StackTrace, ELoglevel.LDEBUG)
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+        Log.Log(">>EXIT Save 1", ELoglevel.LDEBUG)
+    End Sub
+
+    Private Sub SavePurchaseVoucher(ByVal v As IGeneralVoucher, ByVal EnteredAmount As Decimal, ByVal bIsCompleted As Boolean, ByVal VouchersID As Integer)
+        Try
+            Dim sEve As String = "frmQuickPayments.SavePurchaseVoucher"
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+
+            Dim dtBefore As Date = System.DateTime.Now
+            ' Exceptions from v.Save are logged and swallowed, so callers cannot tell a failed
+            ' save from a successful one.
+            v.Save()
+            Dim dtAfter As Date = System.DateTime.Now
+            Log.Log(System.String.Concat("TRACE : Time required to save a Purchase voucher to master database: ", dtAfter - dtBefore), ELoglevel.LINFO)
+
+            Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+    End Sub
+
+    Private Sub SavePurchaseInvoice(ByVal v As IInvoiceVoucher, ByVal EnteredAmount As Decimal, ByVal bIsCompleted As Boolean, ByVal VouchersID As Integer)
+        Try
+            Dim sEve As String = "frmQuickPayments.SavePurchaseInvoice"
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+
+            Dim dtBefore As Date = System.DateTime.Now
+
+
+            Dim dtAfter As Date = System.DateTime.Now
+            Log.Log(System.String.Concat("TRACE : Time required to save a Purchase voucher to master database: ", dtAfter - dtBefore), ELoglevel.LINFO)
+
+            Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+    End Sub
+
+#Region "Control Level Events"
+   
+    Private Sub grd_CellClick(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.Grid.GridCellClickEventArgs)
+
+
+    End Sub
+    Private Sub grd_CheckBoxClick(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.Grid.GridCellClickEventArgs)
+    End Sub
+
+    Private Sub grd_CurrentCellKeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+
+    End Sub
+
+  
+    Private Sub grd_DrawCell(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.Grid.GridDrawCellEventArgs)
+    End Sub
+
+    Private Sub grd_ValidateCell(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, _
+           ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean)
+    End Sub
+
+    Private Sub grd_ValidateCellOnLostFocus(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, _
+           ByVal ID As Integer)
+    End Sub
+
+#End Region
+
+    Private Sub DisplayCurrencyForm()
+        Dim sTransactionPanelName As String = "frmAdditionalCostOfPurchase"
+        BELMEVEL.ApplicationGlobal.DisplayCurrencyForm(CurrencyMaster.ENUM_CURRENCY_VIEW.CurrencyExchangeFromPurchase, sTransactionPanelName, "")
+
+    End Sub
+    Private Function ValidateGrid(ByRef dRow As Integer, ByRef dCol As Integer, ByVal sValue As String, ByVal iID As Integer) As Boolean
+    End Function
+
+    Private Sub frmQuickPayments_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
+        Try
+            Dim sEve As String = "frmQuickPayments.Paint"
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+
+            Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
+
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+    End Sub
+
+#Region " Resize Events "
+    Private Sub frmQuickPayments_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+        Try
+            Dim sEve As String = "frmQuickPayments.frmQuickPayments_Resize"
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+            Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+    End Sub
+#End Region
+
+#Region "FillData Methods"
+
+#Region "Ledger Related"
+    Private Sub SetCurBalanceOfLedgerCombo(ByVal ID As Integer, ByVal lbl As System.Windows.Forms.Label)
+        Try
+            Dim Sign As String
+            Dim dAmount As Decimal
+
+            Sign = ApplicationGlobal.vbNullString
+
+
+            Dim sEve As String = Reflection.MethodBase.GetCurrentMethod.Name & " Enter : "
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+            'NOTE: cboLedger you will get as a parameter
+
+            Dim sCurrencyName As String
+            Dim dExchangeRate As Decimal
+
+            ' Both branches set rate 1 and an empty name, so the displayed figure always equals
+            ' dAmount whatever IsCurrencyEnabled returns.
+            If ApplicationGlobal.IsCurrencyEnabled() Then
+                sCurrencyName = ""
+                dExchangeRate = 1
+            Else
+                sCurrencyName = ""
+                dExchangeRate = 1
+            End If
+
+            Dim ds As DataSet = GetLedgerDetails(ID)
+
+
+            ' Positive balances are labelled credit and negative ones debit, with the minus sign
+            ' kept in the number; zero gets no suffix. Example: -40 at rate 1 shows "-40 "
+            ' followed by Common.sDebit.
+            If dAmount = 0 Then
+                Sign = ApplicationGlobal.vbNullString
+            ElseIf dAmount > 0 Then
+                Sign = Common.sCredit
+            Else
+                Sign = Common.sDebit
+            End If
+            lbl.Text = CStr(dAmount * dExchangeRate) & " " & Sign
+
+
+            If ApplicationGlobal.IsCurrencyEnabled() AndAlso Not sCurrencyName Is Nothing AndAlso Not sCurrencyName Is ApplicationGlobal.vbNullString Then
+
+                lbl.Text = CStr(dAmount)
+            End If
+
+            ' The colour is chosen from the unconverted amount, not from the displayed figure.
+            lbl.ForeColor = GetBalanceDisplayColor(dAmount, ID)
+
+            Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
+
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+    End Sub
+
+
+    Private Function GetCurrentVoucherAmount(ByVal ID As Integer) As Decimal
+        Try
+            Dim sEve As String = Reflection.MethodBase.GetCurrentMethod.Name & " Enter : "
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+
+            Dim dAmount As Decimal
+
+            Dim nRow As Integer = ((Me.grd.Row))
+
+
+            Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
+            Return dAmount
+
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+            Return 0
+        End Try
+    End Function
+
+
+    Private Function IsBalanceToBeShownInRed(ByVal dAmount As Decimal, ByVal LedgerID As Integer) As Boolean
+
+        Try
+            Dim dType As Transactions.TransactionGlobal.TransactionType = Transactions.TransactionGlobal.GetLedgerNature(LedgerID)
+            Dim sEve As String = Reflection.MethodBase.GetCurrentMethod.Name & " Enter : "
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+
+            Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
+
+            ' Every branch returns False, and the exception path falls through to the Function's
+            ' default of False, so callers never receive True.
+            If (dType = Transactions.TransactionGlobal.TransactionType.Expense) AndAlso (dAmount > 0) Then
+                Return False
+
+            ElseIf (dType = Transactions.TransactionGlobal.TransactionType.Income) AndAlso (dAmount < 0) Then
+                Return False
+
+            Else
+                Return False
+            End If
+
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+    End Function
+
+    Private Function IsLedgerOfTypeCashBank(ByVal LedgerID As Integer) As Boolean
+        Try
+            Dim sEve As String = Reflection.MethodBase.GetCurrentMethod.Name & " Enter : "
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+            Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
+
+            ' True needs both an Assets nature and a Cash or Bank head from GetTallyLikeBSHead;
+            ' any error reports False.
+            If GetLedgerNature(LedgerID) = TransactionType.Assets AndAlso GetTallyLikeBSHead(LedgerID, CLng(enumFixedLedgerGroup.Cash), CLng(enumFixedLedgerGroup.Bank)) Then
+                Return True
+            Else
+                Return False
+            End If
+
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+            Return False
+        End Try
+    End Function
+
+    Private Sub cboPaymentAccount_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        Try
+            Dim sEve As String = "frmQuickPayments.Paymentaccount" & " KeyDown : "
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+
+            ' Enter is turned into Tab so it moves to the next field, and setting Handled stops
+            ' the combo acting on Enter itself. SendKeys queues the key, so the move happens after
+            ' this handler returns.
+            If e.KeyCode = Keys.Enter Then
+                SendKeys.Send("{TAB}")
+                e.Handled = True
+
+            End If
+            Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
+
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+    End Sub
+
+    Private Sub RaisePaymentAccountSelectedValueChanged()
+
+        Try
+            Dim sEve As String = "frmQuickPayments.RaisePaymentAccountSelectedValueChanged"
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+
+            'NOTE : cboPaymentAccount will get passed as parameter
+            Me.SetCurBalanceOfLedgerCombo(CInt(Me.cboPaymentAccount.SelectedValue), Me.lblPaymentCurrentBalance)
+
+            Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+    End Sub
+
+    Private Sub cboPaymentAccount_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        Try
+            Dim sEve As String = "frmQuickPayments.Paymentaccount" & " SelectedValueChanged : "
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+
+            ' The label is hidden before the balance is recomputed into it.
+            Me.lblPaymentCurrentBalance.Visible = False
+            Me.RaisePaymentAccountSelectedValueChanged()
+            Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
+
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+    End Sub
+
+    Private Sub cboPartyAccount_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        Try
+            Dim sEve As String = "frmQuickPayments.PartyAccount" & " KeyDown : "
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+
+            If e.KeyCode = Keys.Enter Then
+            End If
+
+            Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
+
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+    End Sub
+
+    Private Sub cboPartyAccount_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            Dim sEve As String = "frmQuickPayments.PartyAccount" & " SelectedValueChanged : "
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+
+
+            ' CInt of Nothing yields 0, so an empty selection looks up ledger 0. A non-numeric
+            ' value throws and is only logged by the Catch below.
+            Me.SetCurBalanceOfLedgerCombo(CInt(Me.cboPartyAccount.SelectedValue), Me.lblPartyCurrentBalance)
+            Me.PartyPreviousNarration()
+
+            ' Shown only after its text and colour are set, so the previous account's balance is
+            ' never displayed beside the new account.
+            Me.lblPartyCurrentBalance.Visible = True
+
+            Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
+
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+    End Sub
+#End Region
+
+    Private Sub chkDueDateFilter_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkDueDateFilter.CheckedChanged
+    End Sub
+
+#End Region
+
+    Private Sub cboProject_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        Try
+            Dim sEve As String = "frmQuickPayments.Project" & " KeyDown : "
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+
+            If e.KeyCode = Keys.Enter Then
+                SendKeys.Send("{TAB}")
+                e.Handled = True
+
+            End If
+
+            Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
+
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+    End Sub
+
+    Private Sub cboProject_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            Dim sEve As String = "frmQuickPayments.Project" & " SelectedValueChanged : "
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+    End Sub
+
+
+#Region "Accounting Months Header Related Methods"
+
+    Private Sub dtFilterDate_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+        Dim sEve As String = Reflection.MethodBase.GetCurrentMethod.Name & " : "
+        Log.Log(">> Enter :" & sEve, ELoglevel.LDEBUG)
+    End Sub
+
+#End Region
+
+    Protected Overrides Sub LoadVoucher(ByVal VouchNo As Integer)
+        Dim VouchersID As Integer
+        Try
+
+
+            Log.Log(">>ENTER LoadVoucher 1", ELoglevel.LDEBUG)
+
+
+
+
+            ' Voucher number 0 means a new voucher: show the next number, run one-time setup, then
+            ' clear every field.
+            If VouchNo = 0 Then
+                Me.DisplayNewVoucherNumber()
+                Me.ExecuteOnlyOnce()
+                Me.EmptyFill()
+
+            Else
+
+                ' IsFromLoadVoucher keeps its default of False here.
+                Me.FillData1(VouchersID)
+            End If
+
+
+
+        Catch ex As Exception
+
+            DAL.ERR_HANDLER.WriteError(ex)
+
+        End Try
+        Log.Log(">>EXIT LoadVoucher 1", ELoglevel.LDEBUG)
+    End Sub
+
+
+    Private Sub FillData1(ByVal iVouchersID As Integer, Optional ByVal IsFromLoadVoucher As Boolean = False)
+        Log.Log(">>ENTER FILLDATA1 1", ELoglevel.LDEBUG)
+        Try
+
+            If IsFromLoadVoucher Then
+
+            End If
+
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+
+
+        Log.Log(">>EXIT FILLDATA1 1", ELoglevel.LDEBUG)
+
+    End Sub
+
+#Region "Miscellaneous Functions"
+
+
+    Private Function GetTotal() As Decimal
+        Try
+            Dim sEve As String = "frmQuickPayments.GetTotal"
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+
+            Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
+
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+            Return 0
+
+        End Try
+    End Function
+
+#End Region
+
+#Region "ITrackFeatures Implementation"
+
+    ''' <summary>
+    ''' Returns the WindowID given to the constructor.
+    ''' </summary>
+    Public Function GetWindowID() As String Implements IWindowID.GetWindowID
+        Return Me.sWID
+    End Function
+
+    Public Overloads Function GetShortcutKeys() As System.Collections.ArrayList Implements IShortcutKeys.GetShortcutKeys
+    End Function
+
+    Public Sub FeaturesChanged() Implements ITrackFeatures.FeaturesChanged
+        Try
+            Dim sEvent As String = "frmQuickPayments.FeaturesChanged"
+            Log.Log("ENTER " + sEvent, ELoglevel.LDEBUG)
+
+            Log.Log("EXIT " + sEvent, ELoglevel.LDEBUG)
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+    End Sub
+#End Region
+
+#Region " Customer/Employee Related "
+
+    Protected Overrides Sub AfterMasterSave2(ByVal e As MasterSaveEventArgs)
+        Dim sEve As String = ""
+        Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+    End Sub
+#Region " Date Changed Events "
+    Private Sub dtPaymentDate_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+        Dim sEve As String = Reflection.MethodBase.GetCurrentMethod.Name & " : "
+        Log.Log(">> Enter :" & sEve, ELoglevel.LDEBUG)
+
+    End Sub
+
+
+#End Region
+
+
+#End Region
+    Private Sub cboCurrency_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        Try
+            Dim sEve As String = "frmQuickPayments.Currency" & " KeyDown : "
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+            If e.KeyCode = Keys.Enter Then
+                SendKeys.Send("{TAB}")
+                e.Handled = True
+
+
+            End If
+            Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+    End Sub
+    Private Sub cboCurrency_ProcessTabKey(ByVal forward As Boolean)
+        Log.Log("forward" + forward.ToString(), ELoglevel.LDEBUG)
+    End Sub
+    Private Sub cboCurrency_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            Dim sEve As String = "frmQuickPayments.Currency" & " SelectedValueChanged : "
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+    End Sub
+
+    Private Sub grd_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+
+    ''' <summary>
+    ''' Enter here saves instead of adding a line, because the designer sets AcceptsReturn to False
+    ''' on this memo. Save runs only when IsClearForTransaction returns True; otherwise the key is
+    ''' ignored.
+    ''' </summary>
+    Private Sub meNarration_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles meNarration.KeyDown
+        Try
+            Dim sEve As String = "frmQuickPayments.meNarration KeyDown"
+
+
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+
+            If e.KeyCode = Keys.Enter Then
+                If Me.IsClearForTransaction() = True Then
+
+                    Me.Save()
+                End If
+            End If
+
+            Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+    End Sub
+
+    Private Sub PartyPreviousNarration()
+
+        Try
+            Dim sEve As String = Reflection.MethodBase.GetCurrentMethod.Name
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+
+            Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+
+    End Sub
+
+    Private Sub VoucherTypePreviousNarration()
+
+        Try
+            Dim sEve As String = Reflection.MethodBase.GetCurrentMethod.Name
+            Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+            Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
+        Catch ex As Exception
+            DAL.ERR_HANDLER.WriteError(ex)
+        End Try
+    End Sub
+
+    Protected Overrides Sub PreviewVoucher()
+
+    End Sub
+
+    ''' <summary>
+    ''' Grid row indices: row 0 holds the column headers and data starts at row 1.
+    ''' </summary>
+    Private Enum EROW As Integer
+        ColHeader = 0
+        StartRow = 1
+    End Enum
+    ''' <summary>
+    ''' Grid column positions 0 to 6. Changing a value moves which grid column the code addresses.
+    ''' </summary>
+    Private Enum ECOL As Integer
+        Extra = 0
+        InvoiceDate = 1
+        Vendor = 2
+        RefNo = 3
+        AmtDue = 4
+        AmtToPay = 5
+        Check = 6
+    End Enum
+
+End Class

@@ -1,0 +1,161 @@
+Imports System.ComponentModel
+Imports CustomControls
+Imports Syncfusion.Windows.Forms.Grid
+Imports BELMEVEL.DAL
+
+
+Partial Friend Class frmAttachments
+
+
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+    End Sub
+
+    Private Sub grd_PushButtonClick(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.Grid.GridCellPushButtonClickEventArgs) Handles grd.PushButtonClick
+        Dim rowIndex As Integer = e.Inner.RowIndex
+        ' Row 0 is the grid's column header row, so clicks there are ignored.
+        If rowIndex = 0 Then Return
+        Dim colIndex As Integer = e.Inner.ColIndex
+
+        ' Only the file-name column opens the file dialog. Buttons in any other column do nothing.
+        Select Case colIndex
+            Case DRADEREL.upAttachments.AttachmentFileName
+                Dim filePath As String = ""
+                Dim fileDialog As New CDialogWrap
+                With fileDialog
+                    .CancelError = True
+                    .Filter = "All Files (*.*)|*.*"
+                    .FileName = ""
+                    .DefaultExt = ""
+                    .Flags = FileDlgConstants.cdlOFNExplorer
+                    .ShowOpen2()
+                    filePath = .FileName
+                End With
+                ' An empty name means no file was picked, and the cell keeps its old value.
+                If filePath = "" Then Return
+                ' The full path from the dialog is stored in the cell, not just the file name.
+                grd.SetValue(rowIndex, DRADEREL.upAttachments.AttachmentFileName, filePath)
+        End Select
+    End Sub
+
+
+    Private Sub grd_ValidateCell(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean) Handles grd.ValidateCell
+        ' Cancel keeps the edit in the cell when validation fails. The lost-focus handler below
+        ' drops the result, so leaving the cell is never blocked there.
+        Cancel = Not ValidateGrid(rowIndex, colIndex, value, ID)
+    End Sub
+
+    Private Sub grd_ValidateCellOnLostFocus(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer) Handles grd.ValidateCellOnLostFocus
+        ValidateGrid(rowIndex, colIndex, value, ID)
+    End Sub
+
+    Private Sub grd_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        ' Modifiers must equal Control exactly, so Ctrl+Shift+S or Ctrl+Alt+S does not trigger a
+        ' save.
+        If e.KeyCode = Keys.S AndAlso e.Modifiers = Keys.Control Then
+            grd.SaveGrid()
+            e.Handled = True
+        End If
+    End Sub
+
+    Private Sub frmAttachments_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Windows.Forms.Application.DoEvents()
+        ' Order matters: the columns are laid out before rows are styled, and RecordOriginal runs
+        ' last so it sees the rows after they are filled.
+        GetAttachments()
+        GridLoad()
+        FillAttachments()   ' Display data on grid.
+        RecordOriginal()
+    End Sub
+
+    Private Sub frmAttachments_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        ' Returning False from SaveChanges keeps the dialog open.
+        e.Cancel = Not SaveChanges()
+    End Sub
+
+    Private Sub FillAttachments()   ' Display data on grid.
+        ' With no records, one blank row is still prepared so the user can add the first
+        ' attachment.
+        If ParentForm.RecordCount = 0 Then  ' No Data
+            Style_AddNewRow(1, True)
+        Else
+            Dim currRow As Integer = 1
+            ' Item numbers are probed from 1 upward. The loop stops at the first missing number,
+            ' so items after a gap are not styled.
+            While Not DraderelDoc.Attachments.Exist(DRADEREL.upAttachments.ItemNumber, currRow.ToString) Is Nothing
+                Style_AddNewRow(currRow, True)
+                currRow += 1
+            End While
+        End If
+        ' RowCount is set to the number of visible rows, not to the number of rows styled above.
+        grd.RowCount = grd.NumberOfDisplayedRows
+    End Sub
+
+    Private Sub GetAttachments()
+    End Sub
+
+    Private Sub GridLoad()
+        Dim iRowCount As Integer = 1
+        grd.DataBindings.Clear()
+        grd.ColCount = 1
+
+        grd.GridVisualStyles = Syncfusion.Windows.Forms.GridVisualStyles.Office2007Blue
+        grd.Appearance = Syncfusion.Windows.Forms.BorderAppearance.Flat
+        grd.BackColor = System.drawing.SystemColors.Control
+        grd.Dock = System.Windows.Forms.DockStyle.Fill
+        grd.AllowDrop = True
+        grd.AllowEditing = True
+        grd.AllowSelection = GridSelectionFlags.Any
+        ' Column 0 is the row header and stays 30 pixels wide.
+        grd.ColWidths.SetSize(0, 30)
+        grd.EnableEnterKeyOptions()
+        grd.InputMode = GridTextBoxInputMode.SimpleInput
+        grd.SmartSizeBox = False
+        grd.RowHeights.SetSize(iRowCount, 20)
+
+        ' Three columns are set up, so the upAttachments column constants must fall within 1 to 3.
+        grd.ColCount = 3
+        grd.Item(iRowCount, 0).Text = "ID"
+        grd.Item(iRowCount, draderel.upAttachments.AttachmentFileName).Text = "Locate Attachment"
+        grd.Item(iRowCount, draderel.upAttachments.AttachmentDescription).Text = "Attachment Description"
+        grd.ColWidths.SetSize(draderel.upAttachments.AttachmentFileName, 240)
+        grd.ColWidths.SetSize(draderel.upAttachments.AttachmentDescription, 100)
+
+        grd.Item(iRowCount, 0).ControlType = GridTextControlType.TextBox
+    End Sub
+
+    Private Sub Style_AddNewRow(ByVal dRow As Integer, ByVal AllowBrowse As Boolean)
+        Dim iColCounter As Integer = 0
+
+        ' Only the columns from ItemNumber to AttachmentFileName are reset. The description column
+        ' is left as it is.
+        For iColCounter = draderel.upAttachments.ItemNumber To draderel.upAttachments.AttachmentFileName
+            grd.Item(dRow, iColCounter).Text = ""
+            grd.Item(dRow, iColCounter).ControlType = GridTextControlType.TextBox
+            grd.Item(dRow, iColCounter).CellModel = grd.CellModels("TextBoxCellModel")
+            grd.Item(dRow, iColCounter).HorizontalAlignment = GridHorizontalAlignment.Left
+
+
+            ' The push button goes on column 2 by position, not by constant, while the click
+            ' handler acts on the AttachmentFileName column.
+            If iColCounter = 1 Then
+                grd.Item(dRow, iColCounter + 1).CellModel = grd.CellModels("PushButtonCellModel")
+                grd.Item(dRow, iColCounter + 1).HorizontalAlignment = GridHorizontalAlignment.Center
+
+            End If
+        Next
+    End Sub
+
+    Private Function ValidateGrid(ByRef dRow As Integer, ByRef dCol As Integer, ByVal sValue As String, ByVal iID As Integer) As Boolean
+        Return True
+    End Function
+
+    Private Function ValidGRD() As Boolean
+        Return True
+    End Function
+
+End Class

@@ -1,0 +1,867 @@
+#Region "Imports"
+Imports DevExpress
+Imports DRADEREL
+Imports BELMEVEL.Reports
+Imports VSS.PrintEnvironment
+Imports VSS.PrintEnvironment.Environment
+Imports BELMEVEL.Portal
+Imports System.ComponentModel
+Imports log4net
+Imports BELMEVEL.UI.Controls
+#End Region
+
+Public Class frmPhysicalStock
+    Inherits BELMEVEL.Transaction.frmVoucherBase
+    Implements ITransaction, BELMEVEL.IWindowID
+
+    '#Region "Constructors"
+
+    Sub New(ByVal iVouchersID As Integer, ByVal bMemorizedDocument As Boolean, Optional ByVal MemorizeDate As Date = #12:00:00 AM#)
+        ' Without a MemorizeDate argument the voucher date becomes the minimum Date value,
+        ' midnight on 1 January of year 1.
+        MyClass.New(iVouchersID)
+        Me.IsMemorizedEntry = bMemorizedDocument
+        DTP_VoucherDate.VoucherDate = MemorizeDate
+    End Sub
+
+    ''' <summary>
+    ''' Every constructor ends here, so InitializeComponent runs once per instance, after the base
+    ''' constructor has built the inherited panels it lays out.
+    ''' </summary>
+    Sub New(Optional ByVal iVouchersID As Integer = 0)
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
+    Sub New(ByVal laVoucherTypeAbbr As String, ByVal laVoucherTypeID As Integer)
+        Me.New(0)
+    End Sub
+
+    Sub New(ByVal laVoucherTypeAbbr As String, ByVal laVoucherTypeID As Integer, ByVal voucherDate As Date)
+        MyClass.New(laVoucherTypeAbbr, laVoucherTypeID)
+    End Sub
+
+#Region "Grid Control Fields"
+
+    Private WithEvents grd As GridExtensions.DataEntryGrid
+#End Region
+
+#Region "Variables"
+
+    Private IsQuitUnconditionaly As Boolean
+    Private IsDuplicateItem As Boolean
+    Private IsDuplicateGodown As Boolean
+    Private Const iStartRow As Integer = 4
+    Private dtProduct As DataTable
+    Private dtProductEOL As DataTable
+    Private bWhileSaving As Boolean
+    Private dtUnits As DataTable
+
+    ''' <summary>
+    ''' The field shares its name with its type. In As, CType and TryCast the name means the type;
+    ''' elsewhere it means this field.
+    ''' </summary>
+    Private PhysicalStock As PhysicalStock
+#End Region
+
+    ''' <summary>
+    ''' These numbers are separate from eCol, where ProductName is 2 and Quantity is 7, so the two
+    ''' enums are not interchangeable.
+    ''' </summary>
+    Private Enum Phy_Stk As Integer
+        ItemName = 1
+        Quantity = 6
+    End Enum
+    Private IsMemorizedEntry As Boolean
+    Private hasDataManupulated As Boolean
+    Private Enum eCol As Integer
+        Hidden = 0
+        Extra
+        ProductName
+        Godown
+        Batch
+        MfgDate
+        ExpiryDate
+        Quantity
+        Amount
+    End Enum
+
+#Region "Methods"
+    ''' <summary>
+    ''' Inserts a detail row below rowIndex. Hidden = 0 marks it as a detail row not yet tied to a
+    ''' product; UpdateDetailRowsAfterCtrlEnter later writes the product ID there. Godown and Batch
+    ''' start as a lone tab, the "name&lt;Tab&gt;id" shape FillCommonItemDetails writes, with both
+    ''' parts empty.
+    ''' </summary>
+    Private Sub AddDetailsRow(ByVal rowIndex As Integer)
+        grd.Rows.Insert(rowIndex + 1)
+        grd(rowIndex + 1, eCol.Hidden) = New DataEntryGridCell(0)
+        grd(rowIndex + 1, eCol.Godown) = New DataEntryGridCell(vbTab, False)
+        grd(rowIndex + 1, eCol.Batch) = New DataEntryGridCell(vbTab, False)
+        grd(rowIndex + 1, eCol.MfgDate) = New DataEntryGridCell(String.Empty, False)
+        grd(rowIndex + 1, eCol.ExpiryDate) = New DataEntryGridCell(String.Empty, False)
+        grd(rowIndex + 1, eCol.Quantity) = New DataEntryGridCell(String.Empty, False)
+        grd(rowIndex + 1, eCol.Amount) = New DataEntryGridCell(String.Empty, False)
+        grd(rowIndex + 1, eCol.Extra) = New DataEntryGridCell(1)
+    End Sub
+
+    ''' <summary>
+    ''' Unlike AddDetailsRow, this inserts at rowIndex itself, pushing the current row down. Hidden
+    ''' holds -1 until an item is chosen, which CheckBatchInDatabase treats as no item.
+    ''' </summary>
+    Private Sub AddProductRow(ByVal rowIndex As Integer, Optional ByVal stockItemID As Integer = -1)
+        'let '-1' be the default value of stockItemID, so that new item is added at the rowIndex which gets the focus.
+        'if stock item is not at rowIndex, then add it at row from where it is to be added.
+        'this row index thing doesnt work in a 'TableBase 'architecture
+        grd.Rows.Insert(rowIndex)
+        grd(rowIndex, eCol.Hidden) = New DataEntryGridCell(stockItemID)
+        grd(rowIndex, eCol.ProductName) = New DataEntryGridCell(vbTab, True, BELMEVELGridCell.enumEditType.Text)
+        grd(rowIndex, eCol.Quantity) = New DataEntryGridCell(String.Empty)
+        grd(rowIndex, eCol.Amount) = New DataEntryGridCell(String.Empty, True, BELMEVELGridCell.enumEditType.Numeric)
+    End Sub
+
+    ''' <summary>
+    ''' Each LoadVoucher call replaces the form contents, so with several saved IDs only the last
+    ''' one stays on screen. LoadVoucher also sets IsMemorizedEntry, so after a save Delete and
+    ''' Memorize do nothing.
+    ''' </summary>
+    Protected Overrides Sub AfterMasterSave2(ByVal e As MasterSaveEventArgs)
+        If e Is Nothing Then Return
+        For Each r As Integer In e.SavedIDs
+            Me.LoadVoucher(r)
+        Next
+        NoOfRowsInGridTotal(grd.Rows.Count - 1)
+        pnlLowerRight.Enabled = False
+
+    End Sub
+    Private Sub BeforeLoad(ByVal voucherDate As Date)
+        PhysicalStock.VoucherDate = voucherDate
+    End Sub
+
+    ''' <summary>
+    ''' Returns True when batch data already exists for the item. Returns False when nothing is
+    ''' found or any of BatchID, GodownID or ItemID is -1.
+    ''' </summary>
+    Private Function CheckBatchInDatabase(ByVal BA As BatchAllocation, ByVal ItemID As Integer) As Boolean
+
+        'Check for the existing stock item in the batch.
+        Dim tdbl As New BATCH_DETAILSTable
+        Dim tdv As DataTable
+        Dim bReturn As Boolean
+        'for the same batch.Should return boolean True in that case.
+        'If this function returns true the batch tags in the xml
+        'are replaced by the actaul data .
+        If BA.BatchID = -1 Or BA.GodownID = -1 Or ItemID = -1 Then Return False
+        Dim sFilter As String = tdbl.COL_BATCHID & " = " & BA.BatchID
+        tdv = tdbl.GetVoucherRelatedData(BA.BatchID, ItemID)
+
+        If Not tdv Is Nothing AndAlso tdv.Rows.Count > 0 Then
+            bReturn = True
+
+            ' A name with ID 0 and exactly one matching row gives a warning and False; two or more
+            ' rows keep True. rowIndex is the form's current row, not an argument, so the warning
+            ' points at that row's Batch cell.
+            If Not BA.GodownInfo.Name Is Nothing AndAlso BA.GodownID = 0 Then
+                If tdv.Rows.Count = 1 Then
+                    ShowMessageBox(UtilityLibrary.MessageTypes.Warning, CTModuleID.msgStockItemAlreadyInBatchExists, rowIndex, eCol.Batch)
+                    bReturn = False
+                End If
+            ElseIf Not BA.BatchInfo.Name Is Nothing AndAlso BA.BatchID = 0 Then
+                If tdv.Rows.Count = 1 Then
+                    ShowMessageBox(UtilityLibrary.MessageTypes.Warning, CTModuleID.msgStockItemAlreadyInBatchExists, rowIndex, eCol.Batch)
+                    bReturn = False
+                End If
+            End If
+        Else
+            Return False
+        End If
+        tdbl.Dispose()
+        Return bReturn
+
+    End Function
+
+    ''' <summary>
+    ''' Counts the rows straight after rowIndex whose Hidden cell is Nothing or 0, stopping at the
+    ''' first other value or the end of the grid. Example: product at row 3, rows 4 and 5 hold 0,
+    ''' row 6 holds 12, so the result is 2.
+    ''' </summary>
+    Private Function CountDetailsRow(ByVal rowIndex As Integer) As Integer
+        'This function is used to return the availability of details row for the current product
+        Dim count As Integer = 0
+        ' Row rowIndex + 1 exists only while Rows.Count is at least rowIndex + 2.
+        While grd.Rows.Count >= rowIndex + 2
+            If Not grd.Rows(rowIndex + 1).Cells(eCol.Hidden).Value Is Nothing Then
+                If CInt(grd.Rows(rowIndex + 1).Cells(eCol.Hidden).Value) = 0 Then
+                    count += 1
+                    rowIndex += 1
+                Else
+                    Exit While
+                End If
+            Else
+                count += 1
+                rowIndex += 1
+            End If
+        End While
+        Return count
+    End Function
+    Protected Overrides Sub Delete()
+        'Memorized Entry No need of Deleting
+        If IsMemorizedEntry = True Then Exit Sub
+        Dim vw As Integer
+        vw = currentVoucherID
+
+        If vw > 0 AndAlso Not IsMemorizedEntry Then
+            Dim str As String
+            str = Environment.GetEnvironmentVariable("BelmevelExtConnect")
+            ' Both branches store the BelmevelExtConnect value followed by the voucher ID: "True57" for
+            ' voucher 57, or just "57" when the variable is unset. The variable is set for this
+            ' process only; child processes started afterwards inherit it.
+            If str = "True" Then
+                str = str & currentVoucherID.ToString
+                Environment.SetEnvironmentVariable("BelmevelExtDelete", str)
+            Else
+                Environment.SetEnvironmentVariable("BelmevelExtDelete", str & currentVoucherID.ToString)
+            End If
+            objVoucher.DeleteVoucher()
+            EmptyFill()
+            SetFocusToGrid()
+            CheckCurrentGridRow()
+        Else
+            grd.CancelEdit()
+            EmptyFill()
+            SetFocusToGrid()
+            CheckCurrentGridRow()
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Asks only when detail rows exist and returns False only when the user declines. It flags
+    ''' objects as deleted; grid rows are not removed here.
+    ''' </summary>
+    Private Function DeleteDetailsRows(ByVal rowIndex As Integer) As Boolean
+        Dim count As Integer = CountDetailsRow(rowIndex)
+        Dim i As Integer
+        If count > 0 Then
+            If Not ShowMessageBox(UtilityLibrary.MessageTypes.Question, CTModuleID.msgPhysicalStockDeleteDetailedBatches) Then
+                Return False
+            End If
+        End If
+        'Delete the detail grid rows and remove the IA object from the product if the same is found on the same row.
+        For i = 1 To count
+            GetInventoryAllocationObject(rowIndex + 1).IsDeleted = True
+            GetInventoryAllocationObject(rowIndex + 1).BatchAllocationList(0).IsDeleted = True
+        Next
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Order: cost allocation, then the details confirmation, then removal. A declined confirmation
+    ''' leaves the grid and IsVoucherModified untouched.
+    ''' </summary>
+    Private Sub DeleteRow(ByVal rowIndex As Integer, Optional ByVal bActivate As Boolean = True)
+        Dim q As Integer = GetProductRowIndex(rowIndex)
+        If DisplayCostAllocationForm(GetInventoryAllocationObject(q), GetBatchAllocationObject(q)) Then
+            Exit Sub
+        End If
+        If Not DeleteDetailsRows(rowIndex) Then
+            Exit Sub
+        End If
+        grd.Rows.Remove(rowIndex, 1, bActivate)
+        If eVoucherType <> VoucherTypes.PhysicalStock Then
+            CalculateNetTotal()
+        End If
+        IsVoucherModified = True
+    End Sub
+
+    ''' <summary>
+    ''' Both paths return False, so DeleteRow always continues past this call. It matters only for
+    ''' flagging IsPhysicalStock on both objects when AC.Add is set. AllocationList must hold at
+    ''' least one entry.
+    ''' </summary>
+    Private Function DisplayCostAllocationForm(ByVal IA As InventoryAllocation, ByVal BA As BatchAllocation) As Boolean
+        'If the current entered stock item has Cost allocation form associated with it then display the
+        'same on required event, return true only if changes are accepted.The address of the object 
+        'is passed by reference so that the same object can be populated with what ever data is entered
+        Dim AC As CostAllocation
+        AC = IA.AllocationList(0)
+        If AC.Add IsNot Nothing Then
+            If IA.IsPhysicalStock Is Nothing Then
+                IA.IsPhysicalStock = True
+            End If
+
+            If BA.IsPhysicalStock = False Then
+                BA.IsPhysicalStock = True
+            End If
+
+            Return False
+        End If
+
+    End Function
+
+    ''' <summary>
+    ''' Writes the generated number back, so later calls keep it instead of generating another.
+    ''' </summary>
+    Private Sub DisplayNewVoucherNumber()
+        If objVoucher.Voucher_Number = "" Then
+            txtVoucherNo.Text = objVoucher.New_VoucherNumber()
+            objVoucher.Voucher_Number = txtVoucherNo.Text
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Only fills gaps. Info objects and names already present are kept; missing ones are created
+    ''' and named from the Godown and Batch cells of the row below the form's current rowIndex.
+    ''' </summary>
+    Private Sub DisplaySerialNoForm(ByVal BA As BatchAllocation, ByVal IA As InventoryAllocation)
+
+        If IA.Godown Is Nothing Then
+            IA.Godown = New GodownInfo
+        End If
+        If IA.GodownInfo.Name Is Nothing Then
+            IA.GodownInfo.Name = grd(rowIndex + 1, eCol.Godown).DisplayText
+        End If
+        If BA.Godown Is Nothing Then
+            BA.Godown = New GodownInfo
+        End If
+        If BA.GodownInfo.Name Is Nothing Then
+            BA.GodownInfo.Name = grd(rowIndex + 1, eCol.Godown).DisplayText
+        End If
+        If IA.Batch Is Nothing Then
+            IA.Batch = New BatchInfo
+        End If
+        If IA.BatchInfo.Name Is Nothing Then
+            IA.BatchInfo.Name = grd(rowIndex + 1, eCol.Batch).DisplayText
+        End If
+        If BA.Batch Is Nothing Then
+            BA.Batch = New BatchInfo
+        End If
+        If BA.BatchInfo.Name Is Nothing Then
+            BA.BatchInfo.Name = grd(rowIndex + 1, eCol.Batch).DisplayText
+        End If
+
+
+        If CDec(grd.Rows(rowIndex + 1).Cells(eCol.Quantity).Value) <> 0 Then
+
+        End If
+
+        IA.Amount = grd.Rows(rowIndex + 1).Cells(eCol.Amount).Value
+        If CheckBatchInDatabase(BA, (GetProductRowIndex_SI(rowIndex) + 1)) Then
+
+        End If
+    End Sub
+
+    Private Sub DisplayUnitsForm(ByVal IA As InventoryAllocation, ByVal BA As BatchAllocation)
+        'If the current entered stock item has alt unit associated with it then display the
+        'same on required event, return true only if changes are accepted.The address of the object 
+        'is passed by reference so that the same object can be populated with what ever data is entered
+
+        If CDec(grd.Rows(rowIndex + 1).Cells(eCol.Quantity).Value) <> 0 Then
+
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Resets header fields only. The grid is left as it is, and both date fields end disabled, the
+    ''' opposite of emptyMemorize.
+    ''' </summary>
+    Public Sub EmptyFill() Implements ITransaction.EmptyFill
+        If Not Me.txt_Narration.Text Is Nothing Then
+            Me.objMasterVoucher = Nothing
+            Me.txt_Narration.Text = ""
+            Me.chkOptional.Checked = False
+            IsVoucherModified = False
+            DTP_VoucherDate.Enabled = False
+            DTP_Effectivedate.Enabled = False
+            chkPostDated.Enabled = False
+            chkPostDated.Checked = False
+
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Also clears the voucher number and enables both dates; objMasterVoucher is kept.
+    ''' </summary>
+    Private Sub emptyMemorize()
+        txtVoucherNo.Text = ""
+        Me.txt_Narration.Text = ""
+        Me.chkOptional.Checked = False
+        DTP_VoucherDate.Enabled = True
+        DTP_Effectivedate.Enabled = True
+        chkPostDated.Checked = False
+    End Sub
+
+    ''' <summary>
+    ''' Writes the product cell as "text&lt;Tab&gt;id", e.g. "text&lt;Tab&gt;42" for item 42, and
+    ''' keeps the ID in TextTag. It then gives the following unassigned detail rows the same ID.
+    ''' Counter is not changed.
+    ''' </summary>
+    Private Sub FillCommonItemDetails(ByVal IA As InventoryAllocation, ByRef Counter As Integer)
+
+        ' Counter is the rowindex of the inventoryAllocation object
+
+        grd(Counter, eCol.ProductName).Value = grd.TextTag(GetProductRowIndex_SI(Counter), 2, IA.ItemInfo) & vbTab & IA.StockItemID
+        grd(Counter, eCol.ProductName).TextTag = IA.StockItemID
+        UpdateDetailRowsAfterCtrlEnter(Counter, IA.StockItemID)
+
+    End Sub
+
+    ''' <summary>
+    ''' Row 0 is reused for the first entry and each later entry is inserted at its own index, so
+    ''' the grid must already have a row 0. Every entry needs at least one batch allocation; its
+    ''' first one drives the date lookup.
+    ''' </summary>
+    Private Sub FillData()
+        Dim IA As InventoryAllocation
+        Dim BA As BatchAllocation
+        Dim counter As Integer
+        ' Code to fill the Stock journal grid with the IA info
+
+        Dim sMessage As String = ""
+        Dim stock As ObjectList(Of InventoryAllocation)
+        stock = PhysicalStock.InventoryEntryList
+        grd.BeginUpdate()
+        ' An exception stops filling at the current entry. Finally still ends batch mode and the
+        ' update, leaving the rows filled so far.
+        Try
+            grd.BatchProcessInit()
+            For Each IA In stock
+                If counter <> 0 Then
+                    grd.Rows.Insert(counter)
+                End If
+                BA = IA.BatchAllocationList.Item(0)
+
+                FillCommonItemDetails(IA, counter)
+                FillMfgDateExpiryDate((counter), BA.StockItemID, BA.BatchInfo.Name, BA.GodownID)
+
+                counter += 1
+            Next
+        Catch
+
+        Finally
+            grd.BatchProcessComplete()
+            grd.EndUpdate()
+        End Try
+        NoOfRowsInGridTotal(grd.Rows.Count - 1)
+        DisplayHelpMessage()
+    End Sub
+
+    ''' <summary>
+    ''' The header fields come from ovh, while GetPhysicalStockObject replaces PhysicalStock with a
+    ''' fresh objVoucher.CreateObject() result whose InventoryEntryList is never Nothing. The grid
+    ''' is filled from that second object.
+    ''' </summary>
+    Private Sub FillItemDetails()
+        Dim tArgs As TransactionEventArgs
+
+        Dim Counter As Integer
+        Dim ovh As VoucherMaster
+        ' With no object for the current ID, a temporary voucher is created and loaded as ID 0.
+        ovh = objVoucher.CreateObject(CType(currentVoucherID, Integer))
+        If ovh Is Nothing Then
+            objVoucher.New_Temp_Voucher()
+            ovh = objVoucher.CreateObject(0)
+        End If
+        ' TryCast leaves PhysicalStock Nothing for another voucher type, but the CType calls below
+        ' throw InvalidCastException in that case.
+        PhysicalStock = TryCast(ovh, PhysicalStock)
+        GetPhysicalStockObject()
+        pnl_AccCode.Visible = False
+
+        Me.DTP_VoucherDate.VoucherDate = CType(ovh, PhysicalStock).VoucherDate
+
+        Me.txtVoucherNo.Text = CStr(objVoucher.Voucher_Number)
+
+        IsVoucherModified = False
+
+
+        Me.txt_Narration.Text = CType(ovh, PhysicalStock).Narration
+
+        ' A missing effective date defaults to the voucher date and is written back into the
+        ' voucher object, not just the control.
+        If CType(ovh, PhysicalStock).EffectiveDate Is Nothing Then
+            CType(ovh, PhysicalStock).EffectiveDate = CType(ovh, PhysicalStock).VoucherDate
+            Me.DTP_Effectivedate.VoucherDate = CType(ovh, PhysicalStock).VoucherDate
+        Else
+            Me.DTP_Effectivedate.VoucherDate = CType(ovh, PhysicalStock).EffectiveDate
+        End If
+        ' Read before the early exits below; used only for the row total once the grid is filled.
+        Counter = CType(ovh, PhysicalStock).GetLastInventoryID
+
+        If Me.PhysicalStock Is Nothing Then Exit Sub
+        ' Only the first entry is checked. An empty list, a first entry without batch allocations,
+        ' or a first batch with GodownID -1 skips the grid fill. EmptyFill then clears the
+        ' narration set above and disables both date fields.
+        If Me.PhysicalStock Is Nothing OrElse Me.PhysicalStock.InventoryEntryList Is Nothing OrElse
+          Me.PhysicalStock.InventoryEntryList.Count = 0 OrElse Me.PhysicalStock.InventoryEntryList.Item(0).BatchAllocationList Is Nothing OrElse
+          Me.PhysicalStock.InventoryEntryList.Item(0).BatchAllocationList.Count = 0 OrElse Me.PhysicalStock.InventoryEntryList.Item(0).BatchAllocationList.Item(0).GodownID = -1 Then
+            EmptyFill() : Exit Sub
+        End If
+
+        FillData()
+
+
+        DisplayNewVoucherNumber()
+        NoOfRowsInGridTotal(Counter)
+    End Sub
+
+
+    ''' <summary>
+    ''' The date cells keep their earlier values when the lookup is skipped.
+    ''' </summary>
+    Private Sub FillMfgDateExpiryDate(ByVal rowIndex As Integer, ByVal StockItemId As Integer, ByVal BatchName As String, ByVal GodownId As Integer)
+        If StockItemId = 0 OrElse GodownId = 0 Then Exit Sub : ' TO TAKE CARE WHILE LOADING A MEMORIZED VOUCHER
+
+        Dim objItemOpeningRateAndValue As ItemOpeningRateAndValue = New ItemOpeningRateAndValue
+        objItemOpeningRateAndValue.GetOpeningRateAndValue(StockItemId, BatchName, GodownId)
+        grd.Rows(rowIndex).Cells(eCol.MfgDate).Value = FormatDate(objItemOpeningRateAndValue.MfgDate)
+        grd.Rows(rowIndex).Cells(eCol.ExpiryDate).Value = FormatDate(objItemOpeningRateAndValue.ExpiryDate)
+    End Sub
+
+    Private Sub FillProductsDataTable()
+        'filling product datatable which contains only those products that are priced.
+
+    End Sub
+
+    ''' <summary>
+    ''' The grid row is mapped to an entry index first; an index outside InventoryEntryList gives
+    ''' Nothing.
+    ''' </summary>
+    Private Function GetBatchAllocationObject(ByVal iRow As Integer) As BatchAllocation
+        'returns the batch allocation object from the physicalstock object for the 'iRow'
+        Dim ob As BatchAllocation = Nothing
+        'This check is just for safty purpose and this function will have current row as enduser can do only one modification.
+        iRow = GetProductRowIndex_SI(iRow)
+        If ob Is Nothing AndAlso iRow >= 0 AndAlso iRow < PhysicalStock.InventoryEntryList.Count Then
+            If Not PhysicalStock.InventoryEntryList(iRow).BatchAllocationList.Item(0) Is Nothing Then
+                ob = PhysicalStock.InventoryEntryList.Item(iRow).BatchAllocationList.Item(0)
+            End If
+        End If
+        Return ob
+    End Function
+
+    Private Sub GetBatchDetailsDataTable(ByVal IA As InventoryAllocation, ByVal godownID As Integer, ByRef dtBatch As DataTable, ByRef dtBatchEndOfList As DataTable)
+    End Sub
+
+    Private Sub GetGodownsDataTable(ByVal IA As InventoryAllocation, ByRef dtGodownName As DataTable, ByRef dtGodownNameEOL As DataTable)
+
+    End Sub
+
+    ''' <summary>
+    ''' Out of range it returns Nothing, so callers that dereference the result need a row that maps
+    ''' to an existing entry.
+    ''' </summary>
+    Private Function GetInventoryAllocationObject(ByVal iRow As Integer) As InventoryAllocation
+        'returns the inventory allocation object from the physicalstock object for the 'iRow'
+        Dim ob As InventoryAllocation
+
+        'This check is just for safty purpose and this function will have current row as enduser can do only one modification.
+        iRow = GetProductRowIndex_SI(iRow)
+        If iRow >= 0 AndAlso iRow < PhysicalStock.InventoryEntryList.Count Then
+            ob = PhysicalStock.InventoryEntryList.Item(iRow)
+            Return ob
+        End If
+    End Function
+
+    Private Sub RemoveUnnecessaryBatchAllocationTagsIfGridBlank()
+
+    End Sub
+
+
+    ''' <summary>
+    ''' CType throws if CreateObject returns another voucher type, and a Nothing result leaves
+    ''' PhysicalStock Nothing. A missing entry list becomes empty so loops over it can run.
+    ''' </summary>
+    Private Sub GetPhysicalStockObject()
+        PhysicalStock = CType(objVoucher.CreateObject, PhysicalStock)
+        If PhysicalStock Is Nothing Then Exit Sub
+        If PhysicalStock.InventoryEntryList Is Nothing Then
+            PhysicalStock.InventoryEntryList = New ObjectList(Of InventoryAllocation)
+        End If
+    End Sub
+
+    Private Function GetProductRowIndex(ByVal rowIndex As Integer) As Integer
+
+    End Function
+
+    ''' <summary>
+    ''' Fixed string, so renaming the class does not change the ID.
+    ''' </summary>
+    Public Function GetWindowID() As String Implements IWindowID.GetWindowID
+        Return "frmPhysicalStock"
+    End Function
+
+    Private Sub GridSettings()
+    End Sub
+
+    Private Function HasNegativeQuantity() As Boolean
+        Dim counter As Integer
+        Dim vUnits As String = GetSettings(DBSetting.Units)
+        Dim vAmount As String = GetSettings(DBSetting.Amount)
+        Return False
+    End Function
+    Protected Overrides Sub LoadVoucher(ByVal iVouchersID As Integer)
+        Dim mo As VoucherMaster
+        Dim po As PhysicalStock
+        ' IsMemorizedEntry is set before the load can fail, so even a voucher that comes back
+        ' empty leaves Delete and Memorize returning at once. Nothing in this class sets it back
+        ' to False.
+        Me.IsMemorizedEntry = True
+        Me.hasDataManupulated = False
+        mo = objVoucher.Get_VoucherObject(iVouchersID)
+        ' CType throws InvalidCastException when the loaded object is not a PhysicalStock; only a
+        ' Nothing object reaches the check below.
+        po = CType(mo, PhysicalStock)
+        If po Is Nothing OrElse po.InventoryEntryList Is Nothing Then
+            Me.EmptyFill()
+            Return
+        End If
+        ' emptyMemorize enables the date fields first. If FillItemDetails then finds no usable
+        ' entries it calls EmptyFill, which disables them again.
+        emptyMemorize()
+
+        objMasterVoucher = mo
+        FillItemDetails()
+        grd.ClearSelection()
+
+        ' Reset again after the grid fill so that loading alone never counts as a user edit.
+        IsVoucherModified = False
+
+
+        chkPostDated.Enabled = False
+
+
+    End Sub
+
+    Protected Overrides Sub Memorize()
+        'Memorized Entry No need of Deleting
+        If IsMemorizedEntry = True Then Exit Sub
+        Dim vw As Integer
+        vw = currentVoucherID
+
+        If vw > 0 AndAlso Not IsMemorizedEntry Then
+            Dim str As String
+            ' Same BelmevelExtDelete value as in Delete: the BelmevelExtConnect value followed by the
+            ' voucher ID.
+            str = Environment.GetEnvironmentVariable("BelmevelExtConnect")
+            If str = "True" Then
+                str = str & currentVoucherID.ToString
+                Environment.SetEnvironmentVariable("BelmevelExtDelete", str)
+            Else
+                Environment.SetEnvironmentVariable("BelmevelExtDelete", str & currentVoucherID.ToString)
+            End If
+            'Edited for deleting the Memorized Voucher
+            Dim str_so As String
+            Dim str_Pur As String
+            str_so = Environment.GetEnvironmentVariable("BelmevelExtSO")
+            str_Pur = Environment.GetEnvironmentVariable("BelmevelExtPO")
+            ' When BelmevelExtSO or BelmevelExtPO is "True", DeleteVoucher is called here and again below.
+            If str_so = "True" OrElse str_Pur = "True" Then
+                objVoucher.DeleteVoucher()
+            End If
+
+            objVoucher.DeleteVoucher()
+            EmptyFill()
+            SetFocusToGrid()
+            CheckCurrentGridRow()
+        Else
+
+            EmptyFill()
+            SetFocusToGrid()
+            CheckCurrentGridRow()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Returning True marks Alt+Left and Alt+Right as handled, so neither reaches the grid or the
+    ''' base form.
+    ''' </summary>
+    Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
+        If keyData = (Keys.Alt Or Keys.Left) Then Return True
+        If keyData = (Keys.Alt Or Keys.Right) Then Return True
+        Return MyBase.ProcessCmdKey(msg, keyData)
+    End Function
+    Protected Overrides Sub Save()
+    End Sub
+
+    Private Sub SetMfgMinDate()
+    End Sub
+
+    ''' <summary>
+    ''' The walk does not stop at the next product row. It runs until a row whose Hidden cell is
+    ''' Nothing or the grid ends, so every row in that stretch gets Extra = 1 when ID is nonzero,
+    ''' while only rows still holding 0 take the ID. CountDetailsRow, by contrast, stops at the
+    ''' first nonzero Hidden value.
+    ''' </summary>
+    Private Sub UpdateDetailRowsAfterCtrlEnter(ByVal rowIndex As Integer, ByVal ID As Integer)
+        For i As Integer = rowIndex + 1 To grd.Rows.Count - 1
+            If Not grd(i, eCol.Hidden).Value Is Nothing Then
+                If CInt(grd(i, eCol.Hidden).Value) = 0 Then
+                    grd(i, eCol.Hidden).Value = ID
+                End If
+                If ID <> 0 Then
+                    grd(i, eCol.Extra).Value = 1
+                End If
+            Else
+                Exit For
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Rows are appended, never replaced, so calling this twice lists each godown twice. Nothing
+    ''' happens when no row is current.
+    ''' </summary>
+    Private Sub UpdateGodownList()
+        If rowIndex = -1 Then Exit Sub
+        For Each ob As BatchAllocation In PhysicalStock.InventoryEntryList.Item(GetProductRowIndex(rowIndex)).BatchAllocationList
+            dtGodownName.Rows.Add(New Object() {ob.GodownID, ob.GodownInfo.Name})
+            dtGodownNameEOL.Rows.Add(New Object() {ob.GodownID, ob.GodownInfo.Name})
+        Next
+    End Sub
+
+    Private Sub UpdateProductList()
+        'Adding of Physical stock item to the list when the quantity is  ..
+        'entered then deleted from the list only when the currentRowIndex >0 or the current row is selected and delete command is fired
+    End Sub
+
+    Private Function ValidateGrid(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer) As Boolean
+        'validate grid an block the grid until valid entry is done.
+        'arrange in a order where the user is more prone for errors so that multiple if-else is less when the valid entry is checked.
+        Return False
+    End Function
+
+    Private Function ValidGodownAndBatch() As Boolean
+        Dim counter As Integer = 0
+        Dim slno As Integer = 0
+        Dim stockItemId As String = String.Empty
+        Dim godownId As String = String.Empty
+        Dim batchNo As String = String.Empty
+        Dim IsValid As Boolean = True
+        'shiffed to physicalstock object
+
+        Return IsValid
+    End Function
+
+#End Region
+
+#Region "Compact Object"
+
+    Private Sub CompactInventoryAllocationObject()
+        ' Used to Delete those W/O with blank stockitem & FirstBatch/InventoryAllocation Object
+    End Sub
+
+
+    Private Sub CompactBatchAllocationObject()
+    End Sub
+
+
+    Private Sub CompactBatchAllocationObject(ByVal IA As InventoryAllocation)
+
+    End Sub
+
+
+#End Region
+
+
+#Region "Form EventHandlerEvents"
+
+    Private Sub frmPhysicalStock_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+
+    End Sub
+
+    Private Sub frmStockJournal_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+
+    End Sub
+
+
+    Private Sub frmPhysicalStock_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+
+    End Sub
+
+    Private Sub frmPhysicalStock_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles Me.Closing
+
+    End Sub
+
+#End Region
+
+
+#Region " Grid EventHandlers"
+
+    Private Sub grd_CurrentCellActivated(ByVal sender As Object, ByVal e As System.EventArgs) Handles grd.CurrentCellActivated
+
+    End Sub
+
+
+    Private Sub grdProductLicense_ValidateCell(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean)
+
+    End Sub
+
+    Private Sub grd_ValidateCellOnLostFocus(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer)
+
+    End Sub
+
+    Private Sub grd_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grd.KeyDown
+
+    End Sub
+
+    Private Sub grd_CurrentCellAltKeyDown(ByVal sender As Object, ByVal keyCode As System.Windows.Forms.Keys) Handles grd.CurrentCellAltKeyDown
+
+    End Sub
+
+
+    Private Sub grd_CurrentCellKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grd.CurrentCellKeyDown
+
+    End Sub
+
+    Private Sub DTP_VoucherDate_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles DTP_VoucherDate.LostFocus
+
+    End Sub
+
+    Private Sub DTP_Effectivedate_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles DTP_Effectivedate.Validating
+    End Sub
+
+
+    Private Sub txtVoucherNo_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtVoucherNo.Validating
+
+
+    End Sub
+
+    Private Sub txtVoucherNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtVoucherNo.KeyDown
+    End Sub
+
+    Private Sub txt_Narration_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_Narration.KeyDown
+
+    End Sub
+
+    Private Sub txt_Narration_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txt_Narration.Validating
+    End Sub
+
+
+    Private Sub chkPostDated_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkPostDated.CheckedChanged
+    End Sub
+
+
+    Private Sub chkPostDated_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles chkPostDated.Validating
+    End Sub
+
+
+    Private Sub pnlOptionalPostDated_Layout(ByVal sender As Object, ByVal e As System.Windows.Forms.LayoutEventArgs) Handles pnlOptionalPostDated.Layout
+
+    End Sub
+#End Region
+
+
+#Region "Obsoletes"
+    <Obsolete()> Private Sub FillVouchersDetails()
+
+    End Sub
+
+    <Obsolete()> Private Function GetSymbol(ByVal rowIndex As Integer) As String
+        Return ""
+    End Function
+
+#End Region
+
+End Class

@@ -1,0 +1,1418 @@
+#Region " Imports "
+Imports BELMEVEL.DataEntryGridColumns
+Imports BELMEVEL.TransactionHelper
+Imports log4net
+Imports DRADEREL
+Imports BELMEVEL.UI.Controls
+#End Region
+
+Partial Public Class frmStockJournal
+    Inherits frmVoucherBase
+    Implements ITransaction, BELMEVEL.IWindowID, ITrackFeatures
+
+#Region " Variables & Constants "
+
+    ''' <summary>
+    ''' Column positions in both grids. The Hidden column holds the allocation code text and carries
+    ''' the allocation in its Tag. STK_JRNL below numbers item, quantity, rate and amount as 11 to
+    ''' 14 on the same grids.
+    ''' </summary>
+    Private Enum eCol
+        Hidden = 0
+        ProductName = 1
+        Godown = 2
+        Batch = 3
+        MfgDate = 4
+        ExpiryDate = 5
+        Quantity = 6
+        Amount = 7
+    End Enum
+    Private Enum STK_JRNL
+        ItemName = 11
+        Quantity = 12
+        Rate = 13
+        Amount = 14
+    End Enum
+
+    Private Const V_AMOUNTROW As String = "AmountRow"
+
+    Private ActiveGrid As String
+    Private bIscontinue As Boolean
+    Private ItemRows As Integer
+    Private IsInterGodownTransfer As Boolean
+    ''' <summary>
+    ''' Rows 0 to 3 are header rows and item rows start at 4. The Alt-key and cell-activation
+    ''' handlers assume the same split.
+    ''' </summary>
+    Private Const iStartRow As Integer = 4
+    Private dtItemName As DataTable
+    Private Const AttachUnit As Boolean = False
+
+    Private Const S_ACTROW As String = "Actual Row"
+    Private bWhileSaving As Boolean
+    Private StockJournal As StockJournal
+    Private firstTime As Boolean
+    Private IsMemorizedEntry As Boolean
+    Private IsItemAllocationOpened As Boolean
+    Dim hasDataManupulated As Boolean
+
+#End Region
+
+#Region " UI "
+
+#Region " constructors "
+
+    Sub New(ByVal iVouchersID As Integer, ByVal bMemorizedDocument As Boolean, Optional ByVal MemorizeDate As Date = Nothing)
+
+        ' This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        ' Add any initialization after the InitializeComponent() call
+
+    End Sub
+
+    Sub New(ByVal iVouchersID As Integer)
+        Me.New(iVouchersID, False)
+    End Sub
+
+    Sub New(ByVal laVoucherTypeAbbr As String, ByVal laVoucherTypeID As Integer)
+
+        ' This call is required by the Windows Form Designer.
+        InitializeComponent()
+        ' Add any initialization after the InitializeComponent() call
+
+    End Sub
+
+    Sub New(ByVal laVoucherTypeAbbr As String, ByVal laVoucherTypeID As Integer, ByVal voucherDate As Date)
+
+        ' This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        ' Add any initialization after the InitializeComponent() call
+
+    End Sub
+
+#End Region
+
+#End Region
+
+#Region " Methods The Form Overrides "
+
+    Protected Overrides Sub AfterMasterSave2(ByVal e As BELMEVEL.MasterSaveEventArgs)
+
+        ' After a successful save that has a document ID, the args are blanked before the base
+        ' handler runs: DocID 0, TransactionID 0 and an empty voucher number. A failed save or a
+        ' zero DocID reaches the base unchanged.
+        If e.Success = True AndAlso e.DocID <> 0 Then
+            e.DocID = 0
+            e.TransactionID = 0
+            e.VoucherNumber = String.Empty
+            MyBase.AfterMasterSave2(e)
+
+        Else
+            MyBase.AfterMasterSave2(e)
+
+        End If
+
+    End Sub
+    ''' <summary>
+    ''' Reorders StockJournal.InventoryAllocations to follow grd1 from row 4 down. The allocation
+    ''' whose code is in the Hidden column of grid row i moves to list position i - 4, so row 4 maps
+    ''' to index 0 and row 5 to index 1. Every code in those rows must exist in the collection. When
+    ''' a voucher class list is present, each allocation also gets its first class. With five rows
+    ''' or fewer the list is left as it is.
+    ''' </summary>
+    Private Sub ArrangeInventoryAllocations()
+        Dim ia As InventoryAllocation = Nothing
+        Dim sIACode As String = String.Empty
+
+        'for some reasons we are taking rows of class not batch. hence wrote a sort of a loop...
+        If Me.grd1.Rows.Count > 4 Then
+            For i As Int32 = 4 To Me.grd1.Rows.Count - 1
+
+                sIACode = Me.grd1.Item(i, eCol.Hidden).Value
+
+                ia = StockJournal.InventoryAllocations.Item(sIACode)
+
+                If Not StockJournal.InventoryAllocations.IndexOf(ia) = i Then
+                    StockJournal.InventoryAllocations.Remove(ia)
+                    StockJournal.InventoryAllocations.Insert(i - 4, ia)
+                End If
+
+                If StockJournal.VoucherClassList IsNot Nothing Then
+                    ia.VoucherClass = StockJournal.VoucherClassList.Item(0)
+                End If
+
+            Next
+
+        End If
+    End Sub
+    Private Function GetStockItemDataTable() As DataTable
+        Return LoadData(SQLQueries.GetStockItems2)
+    End Function
+    Private Function GetStockItemWithoutUnitDataTable() As DataTable
+        Return LoadData(SQLQueries.GetStockItems2NoUnit)
+    End Function
+
+    Private Sub BeforeLoad(ByVal voucherDate As Date)
+        ' A voucher date outside ApplicationStartDate to ApplicationEndDate puts "." plus
+        ' InputDate into the reference number. A date inside the range clears it.
+        If voucherDate >= Common.ApplicationStartDate AndAlso voucherDate <= Common.ApplicationEndDate Then
+            txt_ReferenceNo.Text = String.Empty
+        Else
+            txt_ReferenceNo.Text = "." & InputDate
+        End If
+
+        ' Each grid is loaded twice, first without the voucher-class layout and then with it.
+        GridLoad(grd1, False)
+        GridLoad(grd1, True)
+        GridLoad(grd2, False)
+        GridLoad(grd2, True)
+
+        ' clear appln status message
+        Common.SetApplnStatus()
+
+    End Sub
+
+    Private Sub ChangeAddXmlObject(ByRef GrdName As GridExtensions.DataEntryGrid, ByVal rowIndex As Integer, Optional ByVal Qty As Decimal = 0)
+
+    End Sub
+
+    Protected Overrides Sub Delete()
+
+    End Sub
+
+    Private Sub DeleteRowsIfItemChanged(ByVal dRow As Integer, ByVal bIsGrid1 As Boolean)
+        Dim dRowTemp As Integer = -1
+
+        '  find voucher class row of this item row
+        dRowTemp = GetItemRow(dRow, GetGridFromIsGrid1(bIsGrid1))
+
+        ' delete bill allocations
+        DeleteBillAllocations(bIsGrid1, dRow)
+
+        ' Delete final rows only if it is items first row
+        If dRowTemp <> -1 AndAlso dRow = dRowTemp + 2 Then
+            'delete amount row if present
+            If HasRow(V_AMOUNTROW, dRowTemp) Then
+                ' The amount row directly under the class row is removed first. The next
+                ' DeleteRows call then starts at the same index on the rows that remain.
+                DeleteRows(bIsGrid1, dRowTemp + 1)
+            End If
+
+            DeleteRows(bIsGrid1, dRowTemp + 1, iStartRow + 2) 'Not to delete for next counter
+
+            SetTotalAmountCol(bIsGrid1)
+
+            InsertFinalRowsInGrid1()
+
+        End If
+
+    End Sub
+    Private Function DisplayItemAllocationForm(ByRef dRow As Integer, ByVal IA As InventoryAllocation, ByVal sGodownID As String, ByVal grd As GridExtensions.DataEntryGrid) As Boolean
+        ' ResetTimer is detached from activity events while the allocation form is open. The
+        ' Finally block re-attaches it on every exit path. That includes the ApplicationException
+        ' for a missing stock item and the early False return.
+        RemoveHandler Common.ActivityManager.Activity, AddressOf ResetTimer
+
+        Try
+
+            BackUPValues()
+            ' A missing or zero-ID stock item stops here with E_NeedStockItem, before any godown
+            ' data is loaded.
+            If IA.StockItem Is Nothing OrElse IA.StockItem.ID = 0 Then Throw New ApplicationException(Messages.E_NeedStockItem)
+            GetGodownsDataTable(IA, Nothing)
+            GetStockItemAllocationChildControls(IA, sGodownID, dRow)
+
+            With ItemAllocationView
+                .SingleRowDisplay = False
+                .DisplayMember = "Name"
+                .ValueMember = "ID"
+                .code_New = sNew & GetNewBatchID()
+                .code_FieldName = "name"
+                .ColumnHeader1 = "Godown"
+                .ColumnHeader2 = "Batch"
+                .ColumnHeader3 = Me.lbl_MfgMaterial.Text
+                Dim reg As BELMEVEL.LicenseManager.RegEntry = BELMEVELReg.GetSubKey("150")
+                ' Adding batches from the view needs three things: registry subkey "150" present,
+                ' its status ACTIVATED, and automatic batch numbering on. A missing subkey turns
+                ' it off.
+                .IsAllowBatchAdd = Not reg Is Nothing AndAlso reg.Status = BELMEVELReg.eStatus.ACTIVATED AndAlso Common.IsAutoBatchNo
+                .IsInwardAllocation = False
+
+                .Refinfo.BoundTable = Me.dtItemName.Clone
+                .Refinfo.BoundColumnHeader1 = "ID"
+                .Refinfo.DisplayColumnHeader1 = "DisplayID"
+                .Refinfo.BoundColumnHeader2 = "Name"
+                .Refinfo.Grid = Me.grd1
+
+                'Calculate Indexes
+                .qtyIndex = (Math.Round((Me.grd1.ColCount - 8) / 3)) + 8
+                .amountIndex = .qtyIndex + 1
+                .rateIndex = .amountIndex - 1
+
+                .IsDeemedPositive = IA.IsDeemedPositive
+
+            End With
+
+            If DisplayItemAllocation(grd, dRow) = False Then
+                Return False
+            End If
+
+            Cbo_GodownList.Focus()
+
+            Return True
+
+        Finally
+            AddHandler Common.ActivityManager.Activity, AddressOf ResetTimer
+        End Try
+
+    End Function
+
+    Private Sub DisplayNewVoucherNumber()
+        ' A new voucher with the number box hidden gets a generated number. A visible, non-empty
+        ' box is checked against Regex_VoucherNo, and its text becomes the document's number. An
+        ' empty visible box changes neither the label nor the document.
+        If Me.Document.ID = 0 AndAlso Me.txtVoucherNo.Visible = False Then
+            GetVoucherNumber(True)
+            Me.lbl_No.Text = Me.Document.VoucherTypeName + CConst_Space + Me.Document.VoucherNo
+        ElseIf Me.txtVoucherNo.Visible AndAlso Me.txtVoucherNo.Text <> String.Empty Then
+            If Not MatchRegex(MsgBoxPrompt_RegExp_VoucherNo, Regex_VoucherNo, Me.txtVoucherNo.Text) Then
+                Me.ShowErrorMsgBox(MsgBoxPrompt_RegExp_VoucherNo)
+                Me.txtVoucherNo.Focus()
+            End If
+            Me.lbl_No.Text = Me.Document.VoucherTypeName + CConst_Space + Me.txtVoucherNo.Text
+            Me.Document.VoucherNo = Me.txtVoucherNo.Text
+        End If
+    End Sub
+
+    Private Function DisplaySerialNoForm(ByVal IA As InventoryAllocation) As Boolean
+        RemoveHandler BELMEVEL.Common.ActivityManager.Activity, AddressOf ResetTimer
+        Try
+
+            If SerialNoListView.DisplaySerialNoList(IA, Me.Document.VoucherType, Me.DTP_VoucherDate.Value(Me.Document.VoucherType.ApplicableFrom)) Then
+                Return True
+            Else
+                Return False
+            End If
+        Finally
+            AddHandler BELMEVEL.Common.ActivityManager.Activity, AddressOf ResetTimer
+        End Try
+
+    End Function
+
+    Private Sub DisplayUnitsForm(ByVal IA As InventoryAllocation)
+
+        ' Without a stock item this does nothing. Otherwise dtItemName is reloaded without units
+        ' on every call, replacing the table that DisplayItemAllocationForm clones.
+        If IA Is Nothing OrElse IA.StockItem Is Nothing OrElse IA.StockItem.ID = 0 Then Exit Sub
+        dtItemName = GetStockItemWithoutUnitDataTable()
+
+        If ItemAllocationView.DisplayGodowns(IA.StockItem, dtItemName) Then
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Save detaches this handler for its duration.
+    ''' </summary>
+    Private Sub DTP_VoucherDate_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        ChangeCurrencyFactor()
+    End Sub
+    Public Sub EmptyFill() Implements ITransaction.EmptyFill
+        ' Selects the first godown entry.
+        Cbo_GodownList.SelectedIndex = 0
+    End Sub
+
+    Private Sub emptyMemorize()
+        If Me.IsMemorizedEntry Then
+            MyBase.PageSignature = String.Empty
+        End If
+    End Sub
+
+
+    Public Sub FeaturesChanged() Implements ITrackFeatures.FeaturesChanged
+    End Sub
+    Private Sub FillData()
+        Dim SB As SmartList.BatchAllocation
+        Dim sName As String = String.Empty
+        Dim i As Integer
+        Dim sgodowncode As String = String.Empty
+        Dim sBillCode As String = String.Empty
+        Dim sCostCenterCode As String = String.Empty
+        Dim sRef As String = String.Empty
+        Dim iLastColumnIndex As Integer
+        Dim GodownName As String = String.Empty
+
+
+        With Me.StockJournal
+
+            For Each ia As InventoryAllocation In .InventoryAllocations
+                SB = SetStockJournalValue(ia)
+                iLastColumnIndex = SB.RecordIndex
+                'Penalty Tax will be made as zero till the logic arrived
+                ia.PenaltyTaxRate = 0
+
+                i = iLastColumnIndex
+                GetInventoryGodown(.InventoryAllocations, GodownName, i, VoucherTypeStockJournal)
+                Dim iSBRowCount As Integer
+
+                iSBRowCount = SB.Count
+                For iR As Integer = 0 To Me.grd2.Rows.Count - 1
+                    With Me.grd2
+                        ' For each allocation, the godown name goes into the row above every grd2
+                        ' row whose Godown tag matches the allocation code. At most SB.Count rows
+                        ' are filled.
+                        If ia.Code = .Item(iR, eCol.Godown).Tag AndAlso iSBRowCount > 0 Then
+                            Me.grd2.Item(iR - 1, eCol.Godown).Value = GodownName
+                            iSBRowCount -= 1
+                            If iSBRowCount = 0 Then
+                                Exit For
+                            End If
+                        End If
+
+                    End With
+                Next
+
+            Next
+
+        End With
+
+
+        grd2.Refresh()
+    End Sub
+    Private Function FillDefault_PriceListRate(ByVal IA As InventoryAllocation) As Decimal
+        Return 0
+    End Function
+    Private Function GetRateForStockJrnl(ByVal IA As InventoryAllocation) As Decimal
+        Return 0
+    End Function
+    Private Sub FillItemDetails(ByVal IAL As List(Of InventoryAllocation), ByVal GrdClass As GridExtensions.DataEntryGrid)
+
+    End Sub
+    Private Sub FillProjectDataTable1()
+
+    End Sub
+    Private Sub FillProjectDataTable2()
+
+    End Sub
+    Private Sub FillVouchersDetails()
+        GridLoad3()
+    End Sub
+    Private Function GetBatchAllocationObject(ByVal iRow As Integer, ByVal GrdClass As GridExtensions.DataEntryGrid) As BatchAllocation
+        Return Nothing
+    End Function
+    Private Sub GetDefaultBatchAllocation(ByVal IA As InventoryAllocation, ByVal iRow As Integer, ByVal GrdClass As GridExtensions.DataEntryGrid)
+        Dim ba As BatchAllocation
+        Dim bDefault As Boolean
+
+        If Not IA Is Nothing Then
+            With IA
+
+                If (.BatchAllocations.Count = 0) Then
+                    ' It is a bath less item and godown less item so make the transaction show ...
+                    ba = .BatchAllocations.Add(Math.Round(Now.ToOADate))
+                    ba.BatchName = DRADEREL.CConst_DefaultPrimaryBatchname
+                    bDefault = True
+                Else
+                    ba = .BatchAllocations.Item(0)
+                    bDefault = ba.BatchName = DRADEREL.CConst_DefaultPrimaryBatchname
+
+                End If
+
+
+            End With
+        End If
+
+    End Sub
+    Private Sub GetGodownsDataTable(ByVal IA As InventoryAllocation, ByRef dtGodownName As DataTable)
+
+        Dim dr As DataRow
+        Dim bChooseDefault As Boolean
+
+        dtGodownName = New DataTable
+        ' IA and IA.StockItem must be set before calling. StockItem.ID is read here, ahead of the
+        ' null checks below. The caller's dtGodownName is replaced by the prepared table.
+        dtGodownName = PrepareGodownBatchtable7(False, False, IA.StockItem.ID)
+        bChooseDefault = Not IA Is Nothing AndAlso Not IA.StockItem Is Nothing AndAlso IA.StockItem.ID <> 0
+
+        If (bChooseDefault) Then
+            'only in batchwise costing for non-inventory items must this be done... so here change needed
+
+            If Not IA.StockItem Is Nothing AndAlso IA.StockItem.ID <> 0 AndAlso IA.StockItem.IsInventoryItem = False Then
+
+                dr = dtGodownName.NewRow
+                dr("ID") = "1"
+                dr("Name") = "Default Godown"
+                dr("DisplayID") = 1
+                dr("ParticularsType") = DRADEREL.eParticulars.IsBatch.GetHashCode()
+                dtGodownName.Rows.Add(dr)
+
+            End If
+
+        End If
+
+    End Sub
+    Private Function GetInList(ByVal IA As InventoryAllocation) As Boolean
+        Return False
+    End Function
+    Private Function GetInventoryObject(ByVal iRow As Integer, ByVal GrdClass As GridExtensions.DataEntryGrid) As InventoryAllocation
+        Return Nothing
+    End Function
+    Private Function GetItemRow(ByVal dRow As Integer, ByVal grd As GridExtensions.DataEntryGrid) As Integer
+        Return 0
+    End Function
+    Private Function GetOutList(ByVal IA As InventoryAllocation) As Boolean
+        Return False
+    End Function
+    Private Function GetRateofItem(ByVal ItemID As Integer, ByVal GodownID As Integer, ByVal BatchName As String) As Decimal
+        Return 0
+    End Function
+    Private Sub GetStkJournalObject()
+
+    End Sub
+    Public Function GetWindowID() As String Implements BELMEVEL.IWindowID.GetWindowID
+        Return Nothing
+    End Function
+    Private Sub grd_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs, ByVal drow As Integer)
+
+    End Sub
+    Private Sub GridLoad(ByRef GrdName As GridExtensions.DataEntryGrid, ByVal IsVoucherClass As Boolean)
+
+    End Sub
+    Private Sub GridLoad3()
+
+    End Sub
+
+    Private Sub GridTotal(ByVal GrdName As GridExtensions.DataEntryGrid)
+
+        Dim IAlLIST As Dictionary(Of String, InventoryAllocation).ValueCollection
+        Dim sIACode As String = String.Empty
+
+        IAlLIST = StockJournal.InventoryAllocations.Values
+
+        For Each IA As InventoryAllocation In IAlLIST
+
+            sIACode = IA.Code
+
+
+        Next
+
+        ' The grd1 footer shows the debit total and the grd2 footer the credit total.
+        AttachFooter(grd1, StockJournal.DrTotal)
+        AttachFooter(grd2, StockJournal.CrTotal)
+
+        SetCAPSlocking()
+
+    End Sub
+
+    Protected Overrides Sub LoadVoucher(ByVal iVoucherId As Integer)
+
+    End Sub
+
+    Protected Overrides Sub Memorize()
+
+    End Sub
+
+    Protected Overrides Sub PreviewVoucher()
+        ' Preview needs a license with CostAllocation. Without it, a message is shown and no
+        ' report opens.
+        If BELMEVEL.Common.License IsNot Nothing AndAlso BELMEVEL.Common.License.CostAllocation Then
+            Common.ReportManager.DocIDs = New Integer() {Me.Document.ID}
+            Common.ReportManager.ShowReport(ReportManager.Reports.PRODUCTION_ORDER)
+        Else : MessageBox.Show("Maintaining batchwise details is not allowed as per your license. Kindly upgrade your license.")
+        End If
+    End Sub
+
+    Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
+        Select Case keyData
+            ' Tab always reports handled, so it never reaches the base handler. Only when
+            ' ActiveGrid is "grdItem" does it move grd1 to column 0 of the next row. Other keys
+            ' return False without calling the base handler.
+            Case Keys.Tab
+                If Me.ActiveGrid = "grdItem" Then
+
+                    Me.grd1.SetActiveCell(0, grd1.ActiveRowIndex + 1)
+
+                End If
+                Return True
+
+        End Select
+    End Function
+
+    Private Sub RemoveInventoryINTags()
+
+        'Prepare the Inventory ALLOCATIONS update for stock Journal
+    End Sub
+
+    Protected Overrides Sub Save()
+        ' The voucher-date Leave handler is detached for the whole save, so ChangeCurrencyFactor
+        ' does not run while saving.
+        RemoveHandler Me.DTP_VoucherDate.Leave, AddressOf Me.DTP_VoucherDate_Leave
+        bWhileSaving = True
+
+        'NOTE :: Either the value sequence grouping or sequence of the entries for that group can be different in cost category allocations 
+        'because of the different groups available for different deemed items..
+
+        RefreshTransactionPL()
+
+
+        ' Removing before adding leaves exactly one subscription, even if the handler was already
+        ' attached.
+        RemoveHandler Me.DTP_VoucherDate.Leave, AddressOf Me.DTP_VoucherDate_Leave
+        AddHandler Me.DTP_VoucherDate.Leave, AddressOf Me.DTP_VoucherDate_Leave
+
+
+    End Sub
+
+    Private Sub SetDefaultValues()
+        Dim iRow As Integer
+
+        Dim reg As LicenseManager.RegEntry
+
+        For Each inv As InventoryAllocation In StockJournal.InventoryAllocations
+            reg = BELMEVELReg.GetSubKey("150")
+            ' Default batches are created only for allocations that have no batches, and only when
+            ' subkey "150" is ACTIVATED and automatic batch numbering is on.
+            If reg IsNot Nothing AndAlso reg.Status = BELMEVELReg.eStatus.ACTIVATED AndAlso Common.IsAutoBatchNo AndAlso inv.BatchAllocations.Count = 0 Then
+                iRow = GetItemRow(grd1.ActiveRowIndex + 1, grd1)
+                GetDefaultBatchAllocation(inv, iRow, grd1)
+            End If
+
+        Next
+
+    End Sub
+
+    Private Sub StyleActual(ByVal DROW As Integer, ByRef GrdClass As GridExtensions.DataEntryGrid)
+
+        With GrdClass
+            .Rows.Hidden(DROW) = True
+            .Item(DROW, eCol.Amount).Text = CConst_String_Zero
+        End With
+
+    End Sub
+
+    Private Sub StyleFirstRow(ByVal DROW As Integer, ByRef GrdClass As GridExtensions.DataEntryGrid, Optional ByVal IA As InventoryAllocation = Nothing)
+        Dim Qty As Decimal
+        Dim Rate As Decimal
+        Dim Amt As Decimal
+
+        If Not IA Is Nothing Then
+
+            ' grd1 and grd2 are told apart by control name. Any grid other than grd1 takes the
+            ' second branch.
+            If GrdClass.Name = Me.grd1.Name Then
+
+                With Me.grd1
+                    Qty = IA.actualQty
+                    Rate = .Item(DROW, STK_JRNL.Rate).Text
+                    Amt = .Item(DROW, STK_JRNL.Amount).Text
+
+                    ' The quantity is written back only when it is non-zero and the rate is
+                    ' positive. aransa is set before that write and cleared after the rate step
+                    ' below.
+                    If Qty <> 0 AndAlso Rate > 0 Then
+                        aransa = True
+                        .Item(DROW, STK_JRNL.Quantity).Text = CStr(Qty.ToString)
+                    End If
+
+                    If Me.ActiveGrid = Me.grd1.Name Then
+                        ' When Amount is bound as BilledQuantity, the rate is derived as Amount /
+                        ' Qty at the quantity decimal places. An amount of 250 with a quantity of
+                        ' 4 gives 62.5. A zero or negative quantity sets the rate to zero instead
+                        ' of dividing.
+                        If .GetDataColumnType(DROW, STK_JRNL.Amount) = DRADEREL.SmartList.GridBoundDataColumnType.BilledQuantity Then
+
+                            If Qty > 0 Then
+                                .Item(DROW, STK_JRNL.Rate).Text = DRADEREL.Utilities.Numbers.Divide(Amt, Qty).ToString(GetQtyDecimalPlace, 0, 0)
+                            Else
+                                .Item(DROW, STK_JRNL.Rate).Text = CConst_String_Zero
+                            End If
+
+                        End If
+
+                    End If
+                    aransa = False
+                End With
+
+            Else
+
+                'for Styling Grid 2
+                With GrdClass
+                    ' In the produced-items grid, quantity and rate are cleared together with
+                    ' their tags, and the amount is reset to zero.
+                    Me.SetGridCellValue(CInt(STK_JRNL.ItemName), DROW, False, IA, GrdClass)
+                    .Item(DROW, CInt(STK_JRNL.Quantity)).ResetText()
+                    .Item(DROW, CInt(STK_JRNL.Quantity)).Tag = Nothing
+                    .Item(DROW, CInt(STK_JRNL.Rate)).ResetText()
+                    .Item(DROW, CInt(STK_JRNL.Rate)).Tag = Nothing
+                    .Item(DROW, CInt(STK_JRNL.Amount)).Text = CConst_String_Zero
+
+                End With
+
+            End If
+
+            ' The Hidden cell text is the allocation code, then Delimiter, then OrgIACode.
+            ' CConst_String_Zero stands in when OrgIACode is empty. The cell's Tag holds the
+            ' allocation object itself.
+            GrdClass.Item(DROW, eCol.Hidden).Text = IA.Code & Delimiter & IIf(IA.OrgIACode = String.Empty, CConst_String_Zero, IA.OrgIACode)
+            GrdClass.Item(DROW, eCol.Hidden).Tag = IA
+            GrdClass.Item(DROW, eCol.ProductName).Tag = IA.StockItem
+            ' When BrandingNeeded is set, the branding text is prefixed to the item name. A
+            ' missing stock item leaves only that prefix.
+            GrdClass.Item(DROW, eCol.ProductName).Text = CStr(IIf(Me.BrandingNeeded, Branding.UpdateText(IA.StockItem), String.Empty)) & If(IA.StockItem Is Nothing, String.Empty, IA.StockItem.Name)
+
+        End If
+
+    End Sub
+    Private Sub StyleSecondRow(ByVal DROW As Integer, ByVal GrdClass As GridExtensions.DataEntryGrid, ByVal mType As String)
+        With GrdClass
+
+            ' This styles the row after DROW, not DROW itself: it is hidden, locked and cleared.
+            ' The Rate text stays in that row, and for Amount only the tag is dropped.
+            .Rows.Hidden(DROW + 1) = True
+
+            .Item(DROW + 1, eCol.Hidden).Style.ReadOnly = True
+            .Item(DROW + 1, eCol.ProductName).Style.ReadOnly = True
+
+            .Item(DROW + 1, STK_JRNL.Quantity).Style.ReadOnly = True
+            .Item(DROW + 1, STK_JRNL.Rate).Style.ReadOnly = True
+            .Item(DROW + 1, STK_JRNL.Amount).Style.ReadOnly = True
+
+
+            .Item(DROW + 1, eCol.Hidden).Tag = Nothing
+            .Item(DROW + 1, eCol.Hidden).ResetText()
+
+            .Item(DROW + 1, eCol.ProductName).ResetText()
+            .Item(DROW + 1, eCol.ProductName).Tag = Nothing
+
+            .Item(DROW + 1, STK_JRNL.Quantity).ResetText()
+            .Item(DROW + 1, STK_JRNL.Quantity).Tag = Nothing
+
+            .Item(DROW + 1, STK_JRNL.Amount).Tag = Nothing
+
+        End With
+
+
+    End Sub
+
+#End Region
+
+#Region "    Private Methods "
+
+
+    Private Sub UpdateGridWithNewDataTables(ByVal IsGrid1 As Boolean, ByVal IsStockItem As Boolean)
+
+        Dim Grd As GridExtensions.DataEntryGrid
+
+        Grd = GetGridFromIsGrid1(IsGrid1)
+
+        UpdateGodownList(IsStockItem, Grd, eCol.ProductName, eCol.Godown)
+
+    End Sub
+
+    Private Sub UpdateItemRowsAfterCtrlEnter(ByVal rowIndex As Integer, ByVal ID As Integer, ByVal bIsGrid1 As Boolean)
+        Dim Grd As GridExtensions.DataEntryGrid
+        Dim dRowTemp As Int32
+
+        dRowTemp = GetItemRow(rowIndex, GetGridFromIsGrid1(bIsGrid1))
+
+        If dRowTemp <> -1 Then
+
+            'deleting amount Rows if present
+            If HasRow(V_AMOUNTROW) Then
+                DeleteRows(bIsGrid1, rowIndex + 1)
+                DeleteRows(Not bIsGrid1, rowIndex + 1)
+
+            Else
+                ActiveGrid = GetGridFromIsGrid1(Not bIsGrid1).Name
+                'Deleting Final Rows of current itemID
+                DeleteRows(bIsGrid1, rowIndex + 1, iStartRow + 2)
+
+            End If
+
+            'Delete Items
+            DeleteItemsRows(dRowTemp, bIsGrid1)
+
+            FillGridColsFromRowObject(dRowTemp, bIsGrid1)
+
+            ShiftGridRows(dRowTemp, bIsGrid1)
+
+            'Show Inventory Allocation Form for this Item
+
+            If ID <> 0 Then
+
+                CleanAllocations()
+
+                StockJournal.Cleanup()
+
+                ' Show allocations screen for item
+                Grd = GetGridFromIsGrid1(bIsGrid1)
+                dRowTemp = Grd.ActiveRowIndex
+                Me.grd1.Rows.Hidden(dRowTemp + 2) = True
+                bIscontinue = DisplayInventoryAllocation(dRowTemp + 1, bIsGrid1, 0, 0, 1)
+            Else
+                bIscontinue = False
+            End If
+
+        End If
+    End Sub
+
+    <System.ComponentModel.Description("")> _
+    Private Function ValidateGrid(ByRef dRow As Integer, ByRef dCol As Integer, ByVal sValue As String, ByVal iID As Integer, ByVal bIsGrid1 As Boolean) As Boolean
+
+        Dim sTemp() As String
+        Dim sReturn As String = False
+        Dim GrdClass As GridExtensions.DataEntryGrid
+        Dim ItemGrid As GridExtensions.DataEntryGrid
+        Dim Msg As String = String.Empty
+
+
+        Dim bCostNeeded As Boolean
+        Dim bCheck As Boolean = True
+        Dim DR As Int32
+        Dim GodownItemDT As DataTable
+
+
+        GrdClass = GetGridFromIsGrid1(bIsGrid1)
+        ItemGrid = GetGridFromIsGrid1(Not bIsGrid1)
+
+        bCostNeeded = Not IsVoucherClassNA()
+
+        Select Case Me.GetGridColIndex(GrdClass, dCol)
+            Case STK_JRNL.ItemName
+
+                If ValidateItemIDandDeleteChildRows(dRow, iID, bIsGrid1, VoucherTypeStockJournal, bCostNeeded, False, True) Then
+
+                    Me.LogAction(ItemGrid)
+
+                    If GetStockJournalDetails(grd1, dRow, dCol, sValue) = True Then
+
+                        ' The first and second rows are copied into the other grid only when
+                        ' EmptyRowIndex holds no pending rows.
+                        If (EmptyRowIndex Is Nothing OrElse EmptyRowIndex.Count <= 0) Then
+                            PasteFirstRowDetails(dRow + 1, ItemGrid, 1)
+
+                            PasteSecondRowDetails(dColumnNames:=dColumnNames, Row:=dRow + 2, GrdClassName:=ItemGrid)
+                        End If
+
+                        IsEdited = False
+                        ' At least one allocation must exist here. The first one takes the voucher
+                        ' date as of the voucher type's ApplicableFrom.
+                        StockJournal.InventoryAllocations(0).Date = Me.DTP_VoucherDate.Value(Document.VoucherType.ApplicableFrom)
+                        UpdateItemRowsAfterCtrlEnter(dRow, iID, bIsGrid1)
+                    End If
+
+                    bstockJournal = False
+                    Return True
+                End If
+
+                Return bstockJournal
+
+            Case STK_JRNL.Quantity
+                If Not CheckGridValuesEntered(dRow, dCol, sValue) Then Return False
+
+                sValue = sValue.Trim
+
+                If Not MatchRegex(MsgBoxPrompt_RegExp_Number, Regex_Number, sValue) Then
+                    Msg = "Stock Item Quantity " + MessageNotNumeric
+                    ShowErrorMsgBox(Msg)
+
+                    Return False
+                End If
+
+                ' After a numeric quantity, the cursor moves to grd1's Amount column, three rows
+                ' above the last row.
+                grd1.SetActiveCell(grd1.RowCount - 3, STK_JRNL.Amount)
+                Return True
+
+            Case STK_JRNL.Rate
+                Msg = "Stock Item Rate" + MessageNotNumeric
+            Case STK_JRNL.Amount
+                Return True
+
+        End Select
+        If bCheck Then ShowErrorMsgBox(Msg)
+        Return False
+    End Function
+    Private Function DisplayCostAllocationForm(ByVal IA As InventoryAllocation, ByVal BA As BatchAllocation) As Boolean
+        RemoveHandler Common.ActivityManager.Activity, AddressOf ResetTimer
+        Try
+            CostAllocationControl.DisplayForm(IA, BA)
+        Finally
+            AddHandler Common.ActivityManager.Activity, AddressOf ResetTimer
+        End Try
+    End Function
+
+    Private Sub DisplayInventoryAllocationForm(ByVal IA As InventoryAllocation, ByVal grd As GridExtensions.DataEntryGrid)
+
+        DisplayItemAllocationForm(grd.ActiveRowIndex + 1, IA, IA.Godown.Code, grd)
+
+    End Sub
+#End Region
+
+#Region " Form Level Events "
+
+    Private Sub frmStockJournal_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+
+        'if form is invisible then you will get an error
+        If Me.Visible Then SetCaptionLength(grd1, eCol.ProductName)
+    End Sub
+
+    'On Document Closing
+    Private Sub frmStockJournal_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+
+        Dim result As DialogResult
+        If Me.Document IsNot Nothing Then
+            result = MyBase.Document.Saved
+
+            ' Saved yields a DialogResult. Cancel keeps the form open. No on a form that is not a
+            ' child form cleans up the document. Any other result closes the form without cleanup.
+            If result = Windows.Forms.DialogResult.Cancel Then
+                e.Cancel = True
+            Else
+                If MyBase.IsChildForm = False AndAlso result = Windows.Forms.DialogResult.No Then MyBase.Document.Cleanup()
+
+            End If
+        End If
+
+        ' Dispose removes this same handler again.
+        RemoveHandler BELMEVEL.HotKeys.ChangeHotKeys, AddressOf Me.FeaturesChanged
+
+
+    End Sub
+#End Region
+
+#Region "    Control Events "
+
+    Private Sub frmStockJournal_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+    End Sub
+
+    Private Sub Cbo_GodownList_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Cbo_GodownList.KeyDown
+
+        If Me.Visible = True AndAlso e.KeyCode = Keys.Enter Then MoveCursor(grd1)
+
+    End Sub
+    Private Sub Cbo_GodownList_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Cbo_GodownList.Leave
+        Dim li As ListItem
+
+        Static bentered As Boolean
+        If bentered Then Return
+
+        ' An empty selection is reported only when the form is not in its own validation pass.
+        If Cbo_GodownList.SelectedIndex = -1 AndAlso Me.IsValidating = False Then
+            ShowError("Kindly select a proper godown")
+            Cbo_GodownList.Focus()
+            bentered = True
+            Return
+        End If
+
+        li = Cbo_GodownList.SelectedItem
+        ' Creating a new godown object marks the document unsaved. Changing an existing godown in
+        ' place does not.
+        If StockJournal.Godown IsNot Nothing Then
+            StockJournal.Godown.Change(CInt(li.Value), CStr(li.Text))
+        Else
+            StockJournal.Godown = New DRADEREL.Godown(CInt(li.Value), CStr(li.Text))
+            Document.IsSaved = False
+        End If
+
+
+    End Sub
+    Private Sub Cbo_VoucherClass_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        RemoveHandler Cbo_VoucherClass.Leave, AddressOf Cbo_VoucherClass_Leave
+
+    End Sub
+    Private Sub Cbo_VoucherClass_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+
+        RemoveHandler Cbo_VoucherClass.Leave, AddressOf Cbo_VoucherClass_Leave
+        AddHandler Cbo_VoucherClass.Leave, AddressOf Cbo_VoucherClass_Leave
+    End Sub
+
+    Private Sub Cbo_GodownList_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Cbo_GodownList.Validating
+
+        'Stock Item Declared and divided here
+        Dim sItem As String
+        Dim sItemName As String
+        Dim sStockItemID As Int32
+        Dim IAList As Dictionary(Of String, InventoryAllocation).ValueCollection
+        Dim sGodownID As String
+        Dim sParent() As String
+
+        'IsInterGodownTransfer = True - Eliminates Godown transfer from one batch to another, other combinations are OK.
+        Dim dr As DataRow
+
+        ' Focus on the Cancel button skips this validation. The other Validating handlers follow
+        ' the same rule.
+        If Me.ActiveControl Is Me.btn_Cancel Then Exit Sub
+
+        dr = CType(Me.Cbo_GodownList.SelectedItem, Global.System.Data.DataRowView).Row
+
+        ' A row rejected by VoucherGodown.Validate cancels the change, so focus stays in the box.
+        If Not VoucherGodown.Validate(dr) Then
+            e.Cancel = True
+            Exit Sub
+        End If
+
+        ' The not-applicable godown skips the duplicate check.
+        If Cbo_GodownList.Text.Trim = CConst_NotApplicable Then
+            Return
+        End If
+
+        IAList = StockJournal.InventoryAllocations.Values
+
+        For Each IA As InventoryAllocation In IAList
+
+            sGodownID = IA.Godown.Code
+
+            ' If any allocation already uses the chosen godown, the choice is cancelled. The item
+            ' name is the third Delimiter field of grd1's current Hidden cell, so that text needs
+            ' at least three fields.
+            If sGodownID = CStr(dr("ID")) Then
+
+                sItem = grd1.Item(eCol.Hidden).Text
+                sParent = sItem.Split(Delimiter)
+                sItemName = sParent(2).Trim
+
+                IsInterGodownTransfer = True
+                ShowErrorMsgBox(sItemName & CConst_Space & MessageAllAllocatedtoParticularGodown & dr("Name") & MessageSelectDifGodown)
+                e.Cancel = True
+            End If
+
+
+        Next
+
+    End Sub
+
+    Private Sub cmbProject1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cmbProject1.KeyDown
+        If Me.IsHandleCreated Then
+            Select Case e.KeyCode
+                Case System.Windows.Forms.Keys.Enter
+                    ' Enter in either project box moves to grd2.
+                    If Me.Visible = True AndAlso e.KeyCode = Keys.Enter Then MoveCursor(grd2)
+                    grd2.Focus()
+            End Select
+        End If
+
+    End Sub
+    Private Sub cmbProject1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cmbProject1.Validating
+
+        If Me.ActiveControl Is Me.btn_Cancel Then Exit Sub
+
+        Select Case Me.cmbProject1.SelectedIndex
+
+            ' Index -1 (no selection) and index 0 both clear Project1. Any other project marks the
+            ' document as error-free.
+            Case -1, 0
+                Me.StockJournal.Project.Project1 = Nothing
+                Exit Select
+            Case Else
+                Me.DocumentHasNoErrors = True
+
+        End Select
+
+    End Sub
+    Private Sub cmbProject2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cmbProject2.KeyDown
+        If Me.IsHandleCreated Then
+            Select Case e.KeyCode
+                Case System.Windows.Forms.Keys.Enter
+                    If Me.Visible = True AndAlso e.KeyCode = Keys.Enter Then MoveCursor(grd2)
+                    grd2.Focus()
+            End Select
+        End If
+
+    End Sub
+    Private Sub cmbProject2_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cmbProject2.Validating
+
+        If Me.ActiveControl Is Me.btn_Cancel Then Exit Sub
+
+        Select Case Me.cmbProject2.SelectedIndex
+
+            ' Index -1 and index 0 both clear Project2. Any other project marks the document as
+            ' error-free.
+            Case -1, 0
+                Me.StockJournal.Project.Project2 = Nothing
+                Exit Select
+            Case Else
+                Me.DocumentHasNoErrors = True
+
+        End Select
+
+    End Sub
+    Private Sub txtVoucherNo_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtVoucherNo.Validating
+
+        If Me.ActiveControl Is Me.btn_Cancel Then Exit Sub
+
+        Me.DisplayNewVoucherNumber()
+
+    End Sub
+    Private Sub txtVoucherNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtVoucherNo.KeyDown
+        If Me.Visible = True AndAlso e.KeyCode = Keys.Enter Then MoveCursor(grd1)
+    End Sub
+    Private Sub txt_ReferenceNo_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txt_ReferenceNo.Validating
+
+        If Me.ActiveControl Is Me.btn_Cancel Then Exit Sub
+
+        Me.Document.BillDate = CDate(Me.DTP_VoucherDate.Value(Me.Document.VoucherType.ApplicableFrom))
+        Me.Document.BillNo = Me.txt_ReferenceNo.Text
+
+    End Sub
+
+    Private Sub DTP_VoucherDate_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DTP_VoucherDate.Validated
+
+        Me.lbl_DayofWeek.Text = Utilities.DayofWeek(1, CDate(Me.DTP_VoucherDate.Value(Me.Document.VoucherType.ApplicableFrom)))
+    End Sub
+    Private Sub DTP_VoucherDate_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles DTP_VoucherDate.Validating
+        Dim dr As DataRow
+
+        Dim result As String
+
+        If Me.ActiveControl Is Me.btn_Cancel Then Exit Sub
+
+
+        ' A DataRowView must be selected in Cbo_VoucherClass. With no selection, reading .Row
+        ' fails before any date is stored.
+        dr = CType(Me.Cbo_VoucherClass.SelectedItem, Global.System.Data.DataRowView).Row
+
+        result = dr("CurrencySetting")
+
+        Me.lbl_DayofWeek.Text = Utilities.DayofWeek(1, CDate(Me.DTP_VoucherDate.Value(Me.Document.VoucherType.ApplicableFrom)))
+        Me.Document.BillDate = CDate(Me.DTP_VoucherDate.Value(Me.Document.VoucherType.ApplicableFrom))
+        ' Validating the voucher date overwrites the effective date. DTP_Effectivedate has to be
+        ' validated after it to keep a different effective date.
+        Me.Document.EffectiveDate = CDate(Me.DTP_VoucherDate.Value(Me.Document.VoucherType.ApplicableFrom))
+
+        If txt_ReferenceNo.Text = String.Empty OrElse (DateCompare(Me.DTP_VoucherDate.Value(Me.Document.VoucherType.ApplicableFrom), Common.ApplicationStartDate) > 0 OrElse DateCompare(Me.DTP_VoucherDate.Value(Me.Document.VoucherType.ApplicableFrom), Common.ApplicationEndDate) < 0) Then
+            txt_ReferenceNo.Text = String.Empty
+        End If
+
+
+    End Sub
+    Private Sub DTP_Effectivedate_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles DTP_Effectivedate.Validating
+        If Me.ActiveControl Is Me.btn_Cancel Then Exit Sub
+
+        Me.Document.EffectiveDate = CDate(Me.DTP_Effectivedate.Value(Me.Document.VoucherType.ApplicableFrom))
+    End Sub
+    ''' <summary>
+    ''' These activation handlers set ActiveGrid to the literal "grd1" or "grd2".
+    ''' </summary>
+    Private Sub grd2_CurrentCellActivated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grd2.CurrentCellActivated
+        ActiveGrid = "grd2"
+        Dim ClassAllocations As DRADEREL.InventoryAllocation
+        ' Rows 0 to 3 are header rows and are skipped here.
+        If Me.grd2.ActiveColIndex = 3 AndAlso Me.grd2.ActiveRowIndex >= 4 Then
+
+            ClassAllocations = GetInventoryObject(CInt(Me.grd2.Item(Me.grd2.ActiveRowIndex, 0).Tag), Me.grd2)
+        End If
+    End Sub
+
+    Private Sub grd2_CurrentCellAltKeyDown(ByVal sender As Object, ByVal keyCode As System.Windows.Forms.Keys) Handles grd2.CurrentCellAltKeyDown
+        Dim IA As InventoryAllocation
+        Dim BA As BatchAllocation
+        Dim bDone As Boolean
+
+
+        Select Case keyCode
+
+            Case Keys.I
+
+                If Me.grd2.ActiveRowIndex < 4 Then Exit Sub
+
+                If DocumentHasNoErrors Then
+
+                    IA = Me.GetInventoryObject(CInt(Me.grd2.Item(Me.grd2.ActiveRowIndex, eCol.Hidden).Tag), grd2)
+
+                    If IA Is Nothing OrElse IA.StockItem Is Nothing OrElse IA.StockItem.ID = 0 Then Exit Sub
+
+                    DisplayCostAllocationForm(IA, Nothing)
+
+                End If
+
+            Case Keys.B
+
+                If Me.DocumentHasNoErrors Then
+
+                    BA = GetBatchAllocationObject(CInt(Me.grd2.Item(Me.grd2.ActiveRowIndex, eCol.Hidden).Tag), grd2)
+
+                    ' Alt+B opens per-batch cost allocation only when the allocation has no
+                    ' voucher class or its class is not posted NoClassWise. The grid's grand total
+                    ' is refreshed afterwards.
+                    If Not BA Is Nothing AndAlso (BA.InventoryAllocation.VoucherClass Is Nothing OrElse BA.InventoryAllocation.VoucherClass.PostVoucherClassWise <> ePostVoucherClassWise.NoClassWise) Then
+                        IA = GetInventoryObject(CInt(Me.grd2.Item(Me.grd2.ActiveRowIndex, eCol.Hidden).Tag), grd2)
+                        If IA Is Nothing OrElse IA.StockItem Is Nothing OrElse IA.StockItem.ID = 0 Then Exit Sub
+
+                        DisplayCostAllocationForm(IA, BA)
+                        GrandTotal(grd2, 0, 3, 4)
+                    End If
+
+
+                End If
+        End Select
+
+        ' Any Alt key sets IsEdited to True, including keys with no case. Plain keys in
+        ' CurrentCellKeyDown reset it to False.
+        IsEdited = True
+
+    End Sub
+    Private Sub grd2_CurrentCellKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grd2.CurrentCellKeyDown
+
+        Select Case e.KeyCode
+
+            Case Keys.Enter
+        End Select
+
+        IsEdited = False
+
+
+    End Sub
+    Private Sub grd1_CurrentCellActivated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grd1.CurrentCellActivated
+        Dim ClassAllocations As DRADEREL.InventoryAllocation
+        Dim iColIndex As Integer
+        Dim iRowIndex As Integer
+        ActiveGrid = "grd1"
+
+        iColIndex = Me.grd1.ActiveColIndex
+        iRowIndex = Me.grd1.ActiveRowIndex
+
+        ' Header rows 0 to 3 and the Quantity column (6) skip the allocation lookup.
+        If Me.grd1.ActiveRowIndex > 3 Then
+            If Me.grd1.ActiveColIndex = 6 Then
+                Exit Sub
+            End If
+            ClassAllocations = GetInventoryObject(CInt(Me.grd1.Item(Me.grd1.ActiveRowIndex, 0).Tag), Me.grd1)
+        End If
+
+    End Sub
+    Private Sub grd1_CurrentCellKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grd1.CurrentCellKeyDown
+        Select Case e.KeyCode
+
+            Case Keys.Enter
+        End Select
+
+        IsEdited = False
+    End Sub
+    Private Sub grd1_CurrentCellAltKeyDown(ByVal sender As Object, ByVal keyCode As System.Windows.Forms.Keys) Handles grd1.CurrentCellAltKeyDown
+        Dim IA As InventoryAllocation
+        Dim BA As BatchAllocation
+
+        Select Case keyCode
+
+            Case Keys.I
+
+                If Me.grd1.ActiveRowIndex < 4 Then Exit Sub
+
+                If Me.DocumentHasNoErrors Then
+
+                    IA = GetInventoryObject(CInt(Me.grd1.Item(Me.grd1.ActiveRowIndex, eCol.Hidden).Tag), grd1)
+
+                    If IA Is Nothing OrElse IA.StockItem Is Nothing OrElse IA.StockItem.ID = 0 Then Exit Sub
+
+                    DisplayCostAllocationForm(IA, Nothing)
+
+
+                End If
+
+            Case Keys.B
+
+                If Me.DocumentHasNoErrors Then
+
+                    BA = GetBatchAllocationObject(CInt(Me.grd1.Item(Me.grd1.ActiveRowIndex, eCol.Hidden).Tag), grd1)
+
+                    ' Alt+B runs the same batch rule as in grd2, then refreshes grd1's grand
+                    ' total.
+                    If Not BA Is Nothing AndAlso (BA.InventoryAllocation.VoucherClass Is Nothing OrElse BA.InventoryAllocation.VoucherClass.PostVoucherClassWise <> ePostVoucherClassWise.NoClassWise) Then
+                        IA = GetInventoryObject(CInt(Me.grd1.Item(Me.grd1.ActiveRowIndex, eCol.Hidden).Tag), grd1)
+                        If IA Is Nothing OrElse IA.StockItem Is Nothing OrElse IA.StockItem.ID = 0 Then Exit Sub
+
+                        DisplayCostAllocationForm(IA, BA)
+                        GrandTotal(grd1, 0, 6, 4)
+                    End If
+
+
+                End If
+        End Select
+
+        IsEdited = True
+    End Sub
+    Private Sub grd1_ValidateCell1(ByRef rowIndex As Int32, ByRef colIndex As Int32, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean)
+        Dim Rate As Decimal
+        Dim Amount As Decimal
+        Dim Qty As Decimal
+        Dim iLastRowIndex As Int32
+        Dim IA As InventoryAllocation
+        Dim sCode As String
+        Dim Msg As String = String.Empty
+        Dim grddecimal As Decimal = GetQtyDecimalPlace(CType(StockJournal, IGodownInfo))
+
+        Const grdStockJournal As Boolean = True
+
+        ' While the form is inactive, cell validation does nothing.
+        If Me.InActive Then Exit Sub
+
+        Select Case colIndex
+            Case eCol.ProductName
+
+                Cancel = Not ValidateGrid(rowIndex, colIndex, value, 0, grdStockJournal)
+
+            Case CInt(STK_JRNL.Quantity)
+                iLastRowIndex = grd1.RowCount
+
+                sCode = Me.grd1.Item(eCol.Hidden).Text
+
+                IA = StockJournal.InventoryAllocations.Item(sCode)
+                ' The allocation is taken from the code in grd1's current Hidden cell. Stock is
+                ' checked against the absolute actual quantity, so -5 is checked as 5.
+                ValidateStock("", False, IA.StockItem, Math.Abs(IA.ActualQty), IA)
+
+            Case CInt(STK_JRNL.Rate)
+
+                Rate = CDec(value)
+                Amount = Qty * Rate
+                Me.grd2.Item(rowIndex, STK_JRNL.Rate).Text = CStr(CDec(Rate))
+                Cancel = True
+
+            Case CInt(STK_JRNL.Amount)
+
+                Amount = CDec(value)
+                Rate = Math.Round(Amount / Qty, 2)
+                Me.grd1.Item(rowIndex, STK_JRNL.Amount).Text = CStr(CDec(Amount))
+
+                Cancel = True
+
+        End Select
+    End Sub
+    Private Sub grd2_ValidateCell(ByRef rowIndex As Int32, ByRef colIndex As Int32, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean)
+        Dim TempDecimal As Decimal
+        Dim Rate As Decimal
+        Dim Amount As Decimal
+        Dim Qty As Decimal
+        Dim IA As InventoryAllocation
+        Dim BA As BatchAllocation
+        If Me.InActive Then Exit Sub
+
+        Dim grddecimal As Decimal = GetQtyDecimalPlace(CType(StockJournal, IGodownInfo))
+        Select Case colIndex
+            Case CInt(STK_JRNL.Quantity)
+
+                If CStr(Me.grd2.Item(rowIndex, CInt(STK_JRNL.Quantity)).Tag) = String.Empty OrElse CStr(Me.grd2.Item(rowIndex, CInt(STK_JRNL.Quantity)).Text) = String.Empty Then
+                    ' An empty quantity defaults to the stock item's MultiplicationFactor, kept in
+                    ' the Tag. It is shown rounded to the quantity decimal places, so a factor of
+                    ' 1.2345 with 2 places shows 1.23. Column 0's Tag indexes the allocation and
+                    ' column 1's Tag indexes the batch.
+                    Me.grd2.Item(rowIndex, CInt(STK_JRNL.Quantity)).Tag = Me.StockJournal.InventoryAllocations(CInt(Me.grd2.Item(rowIndex, 0).Tag)).StockItem.MultiplicationFactor
+                    Me.grd2.Item(rowIndex, CInt(STK_JRNL.Quantity)).Text = CStr(Math.Round(CDec(Me.grd2.Item(rowIndex, CInt(STK_JRNL.Quantity)).Tag), grddecimal))
+                Else
+                    Dim InvAllocation As InventoryAllocation
+                    Dim BatchAllocation As BatchAllocation
+
+                    InvAllocation = CType(StockJournal.InventoryAllocations(CInt(Me.grd2.Item(rowIndex, 0).Tag)), InventoryAllocation)
+                    BatchAllocation = CType(InvAllocation.BatchAllocations(CInt(Me.grd2.Item(rowIndex, 1).Tag)), BatchAllocation)
+
+
+                End If
+
+            Case CInt(STK_JRNL.Rate)
+                Cancel = Not ValidateGrid(rowIndex, colIndex, value, 0, False)
+
+                Rate = CDec(value)
+                Amount = Qty * Rate
+                Me.grd2.Item(rowIndex, STK_JRNL.Rate).Text = CStr(CDec(Amount))
+                Me.grd2.Item(rowIndex, STK_JRNL.Rate).Text = CStr(CDec(Rate))
+
+
+            Case CInt(STK_JRNL.Amount)
+                Cancel = Not ValidateGrid(rowIndex, colIndex, value, 0, False)
+
+                Amount = CDec(value)
+                Rate = Math.Round(Amount / Qty, 2)
+                Me.grd2.Item(rowIndex, STK_JRNL.Amount).Text = CStr(CDec(Amount))
+
+
+        End Select
+
+
+    End Sub
+    Private Sub grd3_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grd3.KeyDown
+
+    End Sub
+    Private Sub grd1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grd1.KeyDown
+        If Me.Visible = True AndAlso e.KeyCode = Keys.Enter Then MoveCursor(grd2)
+    End Sub
+    Private Sub grd2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grd2.KeyDown
+        If Me.Visible = True AndAlso e.KeyCode = Keys.Enter Then MoveCursor(grd2)
+    End Sub
+
+    Private Sub grd2_ValidateCellOnLostFocus(ByRef rowIndex As Int32, ByRef colIndex As Int32, ByVal value As String, ByVal ID As Integer)
+        If Me.DocumentHasNoErrors() Then
+
+        End If
+    End Sub
+
+    Private Sub grd1_ValidateCellOnLostFocus(ByRef rowIndex As Int32, ByRef colIndex As Int32, ByVal value As String, ByVal ID As Integer)
+
+        If Me.DocumentHasNoErrors Then
+
+        End If
+    End Sub
+    Private Sub grd3_CurrentCellKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grd3.CurrentCellKeyDown
+        IsEdited = False
+    End Sub
+
+    Private Sub grd3_CurrentCellAltKeyDown(ByVal sender As Object, ByVal keyCode As System.Windows.Forms.Keys) Handles grd3.CurrentCellAltKeyDown
+
+        Select Case keyCode
+
+            Case Keys.I
+
+
+        End Select
+
+        IsEdited = True
+    End Sub
+
+    Private Sub grd3_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles grd3.Validating
+
+
+    End Sub
+
+    Private Sub pnlOptionalPostDated_Layout(ByVal sender As Object, ByVal e As System.Windows.Forms.LayoutEventArgs) Handles pnlOptionalPostDated.Layout
+        If Me.chkPostDated.Visible AndAlso Me.chkOptional.Visible Then
+            ' With both boxes visible, Optional starts at half the panel width and PostDated at
+            ' the left edge. With only one visible, that box starts at a quarter width. A
+            ' 400-pixel panel gives 200 and 0, or 100.
+            Me.chkOptional.Left = CInt(Me.pnlOptionalPostDated.Width / 2)
+            Me.chkPostDated.Left = 0
+        ElseIf Me.chkOptional.Visible Then
+            Me.chkOptional.Left = CInt(Me.pnlOptionalPostDated.Width / 4)
+        ElseIf Me.chkPostDated.Visible Then
+            Me.chkPostDated.Left = CInt(Me.pnlOptionalPostDated.Width / 4)
+        End If
+    End Sub
+
+    Private Sub chkOptional_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles chkOptional.Validating
+        ' The optional and post-dated state is saved unless focus has moved to a ButtonAdv. It is
+        ' also saved when no control is active.
+        If ActiveControl Is Nothing OrElse TypeOf Me.ActiveControl Is Syncfusion.Windows.Forms.ButtonAdv = False Then
+            Save_OptionalPostDated()
+        End If
+    End Sub
+    <Obsolete()> _
+    Private Sub cbo_CurrencyType_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        If Me.Visible = True AndAlso e.KeyCode = Keys.Enter Then MoveCursor(grd1)
+
+    End Sub
+    <Obsolete()> _
+    Private Sub cbo_CurrencyType_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+
+
+    End Sub
+    <Obsolete()> _
+    Private Sub grd1_CurrentCellActivating(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.Grid.GridCurrentCellActivatingEventArgs)
+
+
+    End Sub
+
+#End Region
+
+End Class

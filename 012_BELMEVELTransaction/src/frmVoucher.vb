@@ -1,0 +1,1057 @@
+Imports DRADEREL
+Imports Xpc = DRADEREL.XMLPayLoadCust
+Imports syn = Syncfusion.Windows.Forms.Grid
+Imports Syncfusion.Windows.Forms.Tools
+Imports BELMEVEL.UI.Controls
+Imports Syncfusion.Windows.Forms.Grid
+Imports BELMEVEL.SubstitutionRules
+Imports Syncfusion.Windows.Forms
+Imports Syncfusion
+<ColorScheme(ENUM_COLORSCHEME.Fuchsia)> _
+Public Class frmVoucher
+    Inherits BELMEVEL.frmVoucherBase
+    Implements ITransaction, BELMEVEL.ITrackFeatures, IShortcutKeys, BELMEVEL.IWindowID
+
+#Region "Private Constants"
+
+    ''' <summary>
+    ''' These are Const, so each value is compiled into every use in this assembly; keep the tags
+    ''' distinct from one another.
+    ''' </summary>
+    Private Const NarrationRow As String = "N"
+    Private Const CurBalanceRow As String = "CB"
+    Private Const DetailsRow As String = "DETAILS"
+    Private Const CostCentre As String = "CC"
+    Private Const Billwise As String = "BW"
+    Private Const TaxDetail As String = "TCS"
+    Private Const BillwiseForTDSDed As String = "BT"
+    Private Const InventoryAllocations As String = "IA"
+    Private Const VatTaxClassXML As String = "VatTaxClassXML"
+
+    ''' <summary>
+    ''' Holds only constants, read as FormtoIssue.CForm and so on. Each value includes a space, as
+    ''' in "C Form", so a comparison must use that exact text.
+    ''' </summary>
+    Private Class FormtoIssue
+        'constant for FormtoIsssue values
+        Public Const CForm As String = "C Form"
+        Public Const DForm As String = "D Form"
+        Public Const FForm As String = "F Form"
+        Public Const HForm As String = "H Form"
+        Public Const IForm As String = "I Form"
+
+        ''' <summary>
+        ''' Private so no instance can be created; the type only groups its constants.
+        ''' </summary>
+        Private Sub New()
+        End Sub
+    End Class
+    ''' <summary>
+    ''' Same pattern as FormtoIssue: constants only, values with a space, no instances.
+    ''' </summary>
+    Private Class FormtoReceive
+        'constant for FormtoReceive values
+        Public Const E1Form As String = "E1 Form"
+        Public Const E2Form As String = "E2 Form"
+
+        ''' <summary>
+        ''' Private so the class cannot be instantiated.
+        ''' </summary>
+        Private Sub New()
+        End Sub
+    End Class
+
+    ''' <summary>
+    ''' Column 0 of a Syncfusion grid is its row-header column, so data columns start at 1. The
+    ''' values run 1 to 9 without gaps; inserting a member renumbers every later one.
+    ''' </summary>
+    Private Enum eCol As Integer
+        ExtraData = 1
+        DrCr = 2
+        Particulars = 3
+        Narration = 4
+        BillDate = 5
+        BillName = 6
+        BillAmount = 7
+        DebitAmt = 8
+        CreditAmt = 9
+    End Enum
+#End Region
+
+#Region "Private Area"
+
+    ''' <summary>
+    ''' Row 0 of a Syncfusion grid is the column-header row, so data rows start at 1.
+    ''' </summary>
+    Private Const iStartRow As Integer = 1
+    Private Const DefaultRows As Integer = 2
+
+    Private Const INTEREST As String = "Interest"
+    Private Const ServiceTaxDetails As String = "Service Tax Details"
+    Private Const TDSDetails As String = "TDS"
+    Private Const BillwiseForTDS As String = "BwTDS"
+
+#End Region
+
+#Region "Private Variables"
+    Private IsFromCtrlD As Boolean
+    Private TDSDeducteeSpecialRate As Decimal
+    Private InsertCreditAdjRowNo As Integer
+
+    Private colWidthIndexer As ArrayList
+    Private NotShowServiceTaxBillwiseForm As Boolean
+    ''' <summary>
+    ''' A Bitmap holds unmanaged GDI+ memory until Dispose is called; when this field or bmpStretch
+    ''' is replaced, the previous image is released only by disposing it.
+    ''' </summary>
+    Private bmp As System.Drawing.Bitmap
+    Private bmpStretch As System.Drawing.Bitmap
+#End Region
+
+#Region "Public Methods"
+
+    ''' <summary>
+    ''' Always returns Nothing, so a caller of IShortcutKeys.GetShortcutKeys must accept a null list
+    ''' from this form.
+    ''' </summary>
+    Public Function GetShortcutKeys() As System.Collections.ArrayList Implements IShortcutKeys.GetShortcutKeys
+        Return Nothing
+    End Function
+
+#End Region
+
+#Region "Prev Detail Variables"
+    Private PrevInterestRate As Decimal
+    Private PrevInterestToDate As DateTime
+#End Region
+
+#Region "Private Variables"
+
+    Private isOpeningBalance As Boolean
+    Private voucher As DRADEREL.GeneralVoucher
+    Private OldVoucher As DRADEREL.GeneralVoucher
+
+    Private IsMemorizedEntry As Boolean
+    Private ftime As Boolean
+    Private OldVouchno As Integer
+    Private GroupId As Integer
+    Private CurrencyID As Integer
+    Private TDSTaxLedger As Integer
+    Private BankLedgerID As Integer
+    Private ChequeAmount As Decimal
+
+    Private ChequeTemplateFilename As String
+    Private bIsTcsApplicable As Boolean
+
+#End Region
+
+#Region "Interest form member variables "
+
+    Private InterestParam As InterestParameters
+
+#End Region
+
+    Private PartyAllocation As DRADEREL.AccountingAllocation
+    Private PartyAmount As Decimal
+    Private bIsSingleEntryMode As Boolean
+    Private UseSingleEntryModeForPymtRcptContra As Boolean
+
+#Region "ServiceTax"
+    Private TaxLedgerID As Integer
+#End Region
+
+#Region "VoucherDataProvider Changes"
+
+    Private _VDP As IVoucherDataProvider
+    Private mVoucherTypeID As Integer
+    Private UName As String
+    Private VID As String
+    Private bIsAllowToSave As Boolean
+
+
+#End Region
+
+#Region "Properties"
+
+    Private Property ExtraData(ByVal rowIndex As Integer) As System.Collections.Hashtable
+        Get
+            Return Nothing
+        End Get
+        Set(ByVal value As System.Collections.Hashtable)
+        End Set
+    End Property
+
+    Private ReadOnly Property GetDrCrDataSource() As Collections.Specialized.StringCollection
+        Get
+            Return Nothing
+        End Get
+    End Property
+
+    Private Property IsSingleEntryMode() As Boolean
+        Get
+            Return False
+        End Get
+        Set(ByVal value As Boolean)
+        End Set
+    End Property
+
+    Private Property VDP() As IVoucherDataProvider
+        Get
+            Return Nothing
+        End Get
+
+        Set(ByVal vdp As IVoucherDataProvider)
+        End Set
+    End Property
+    Public Property VoucherTypeID() As Integer
+        Get
+            Return 0
+        End Get
+        Set(ByVal Value As Integer)
+        End Set
+    End Property
+
+#End Region
+
+#Region "Constructor"
+
+    ''' <summary>
+    ''' MemorizeDate defaults to Nothing, which for DateTime is DateTime.MinValue, so omitting it
+    ''' cannot be told apart from passing MinValue explicitly.
+    ''' </summary>
+    Public Sub New(ByVal iVouchersID As Integer, ByVal bMemorizedDocument As Boolean, ByVal bDummyAddMode As Boolean, Optional ByVal MemorizeDate As DateTime = Nothing)
+    End Sub
+
+    Public Sub New(ByVal iVoucherTypeID As Integer, ByVal voucherDate As DateTime)
+    End Sub
+
+    Public Sub New(ByVal iVoucherTypeID As Integer, ByVal bDummyAddMode As Boolean)
+    End Sub
+
+    ''' <summary>
+    ''' The Integer here is a vouchers ID, while the two-argument overloads take a voucher type ID
+    ''' first; both are plain Integers, so the compiler cannot catch one passed as the other.
+    ''' </summary>
+    Public Sub New(ByVal iVouchersID As Integer)
+    End Sub
+
+    Public Sub New(ByVal v As DRADEREL.GeneralVoucher)
+    End Sub
+
+    Public Sub New(ByVal iVoucherTypeID As Integer, ByVal VoucherDate As DateTime, ByVal bIsSingleEntryMode As Boolean)
+    End Sub
+
+#End Region
+
+#Region "Form Events"
+    Private Sub DTP_VoucherDate_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    End Sub
+    Private Sub DTP_VoucherDate_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+    Private Sub DTP_VoucherDate_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub txt_Narration_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    End Sub
+    Private Sub txt_Narration_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    End Sub
+    Private Sub txtVoucherNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    End Sub
+    Private Sub DateTimePicker1_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+    Private Sub txtVoucherNo_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+    Private Sub DTP_VoucherDate_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+    Private Sub txtFormtoIssueNo_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+    Private Sub txt_ReferenceNo_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+    Private Sub txt_Narration_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+    Private Sub txtNameOnCheque_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+    Private Sub txtCrossChequeUsing_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+    Private Sub DTP_Effectivedate_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+    Private Sub txtChequeNo_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+    Private Sub txtTDSCHLNTYPE_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+    Private Sub txtVCHTDSBANKNAME_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+    Private Sub grd_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    End Sub
+    ''' <summary>
+    ''' rowIndex, colIndex and Cancel are ByRef, so values assigned here flow back to the code that
+    ''' raised the call.
+    ''' </summary>
+    Private Sub grd_ValidateCell(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean)
+    End Sub
+
+    Private Sub grd_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+    ''' <summary>
+    ''' rowIndex and colIndex are ByRef, so changes made here reach the caller.
+    ''' </summary>
+    Private Sub grd_ValidateCellOnLostFocus(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer)
+    End Sub
+    Private Sub grd_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+    Private Sub grd_CurrentCellKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    End Sub
+    Private Sub grd_CurrentCellAltKeyDown(ByVal sender As Object, ByVal keyCode As System.Windows.Forms.Keys)
+    End Sub
+    Private Sub chkOptional_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+    Private Sub chkIsDeclared_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+    Private Sub chkPostDated_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+    Private Sub Cbo_VoucherClass_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    End Sub
+    Private Sub Cbo_VoucherClass_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    End Sub
+    Private Sub Cbo_PartyLedgerList_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+    Private Sub cboFormtoIssue_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+    Private Sub cboFormtoReceive_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+    Private Sub Cbo_PartyLedgerList_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    End Sub
+    Private Sub Cbo_PartyLedgerList_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    End Sub
+
+    Private Sub cbo_CostCentreClass_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+    Private Sub cbo_CostCentreClass_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+    Private Sub cbo_VoucherClass_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+    Private Sub cbo_CurrencyType_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+
+    End Sub
+    Private Sub cbo_CurrencyType_ProcessTabKey(ByVal forward As Boolean)
+    End Sub
+    Private Sub cbo_CurrencyType_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+    Private Sub cboUsedFor_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+
+    Private Sub cboFormtoIssue_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+    Private Sub cboFormtoReceive_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+
+    Private Sub Panel1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    End Sub
+    ''' <summary>
+    ''' Handles attaches this method to balloon.Click when the form is constructed, so balloon must
+    ''' remain a WithEvents member.
+    ''' </summary>
+    Private Sub balloon_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles balloon.Click
+    End Sub
+
+#End Region
+
+    ''' <summary>
+    ''' Obsolete without a message: any new call compiles with a warning, not an error.
+    ''' </summary>
+    <System.Obsolete()> Private Function CalculateInterestByCalendarMonth(ByVal rateOfInterest As Decimal, ByVal amount As Decimal, ByVal startDate As DateTime, ByVal endDate As DateTime) As Decimal
+    End Function
+
+#Region "4.Private Code"
+
+    Private Function AddNewRow(ByVal rowIndex As Integer, ByVal bFromNarrationRow As Boolean) As Integer
+    End Function
+
+    Private Function AddNewRow(ByVal rowIndex As Integer, ByVal bFromNarrationRow As Boolean, ByVal IsDrRow As Boolean) As Integer
+    End Function
+
+    Protected Overrides Sub AfterMasterSave2(ByVal e As BELMEVEL.MasterSaveEventArgs)
+    End Sub
+
+
+    Private Sub AutoCalculateTDSAmount(ByVal rowIndex As Integer, ByVal dAmountToCalculate As Decimal, ByVal bIsTDSToBeDeducted As Boolean)
+    End Sub
+
+    Private Function AutoFillBillAllocationForCompoundInterest(ByVal AA As AccountingAllocation) As BillAllocations
+    End Function
+
+    ''' <summary>
+    ''' Results come back through the two ByRef arguments rather than a return value.
+    ''' </summary>
+    Private Sub CalculateDebitCreditTotal(ByRef cDebitAmount As Decimal, ByRef cCreditAmount As Decimal)
+    End Sub
+
+    Private Function CalculateTotalInterest(ByVal ILL As InterestCollections) As Decimal
+
+    End Function
+
+
+    Private Function CheckCreditLimit() As Boolean
+    End Function
+
+    Private Function CheckDrCrLedgers() As Boolean
+    End Function
+
+    Private Function CheckJournalClass() As Boolean
+        Return False
+
+    End Function
+
+    ''' <summary>
+    ''' rowIndex has no As clause, so it is typed Object and this file compiles only with Option
+    ''' Strict Off; an Integer passed here arrives boxed and any arithmetic on it is late bound.
+    ''' </summary>
+    Private Function CheckTDSDuty(ByVal rowIndex) As Boolean
+
+    End Function
+
+    Private Function CheckUsedFor() As Boolean
+    End Function
+
+    Private Sub CommonForNewRow(ByVal rowIndex As Integer, ByVal sDrCr As String, ByVal pFormatString As String, ByVal pFormatString1 As String)
+    End Sub
+
+    Private Function CreateAndValidateXML() As Boolean
+    End Function
+
+    Protected Overrides Sub PrintAfterSavingVoucher(ByVal sGUID As String)
+    End Sub
+
+    Private Function CreditAdjustmentRowToInsert(ByVal rowindex As Integer) As Integer
+    End Function
+
+    Private Sub CreditPeriod(ByVal row As Integer, Optional ByVal TB As DRADEREL.TaxBillAllocation = Nothing)
+    End Sub
+
+    Protected Overrides Sub Delete()
+    End Sub
+
+    Private Function DisplayBillwiseForm(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal AA As AccountingAllocation) As Boolean
+    End Function
+
+    Private Function DisplayBillwiseFormForForexClass(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal AA As AccountingAllocation) As Boolean
+    End Function
+
+    Private Function DisplayCostAllocationForm(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal AA As AccountingAllocation) As Boolean
+    End Function
+
+    Private Sub DisplayCurrencyForm(ByVal dRow As Integer, ByVal AA As AccountingAllocation)
+    End Sub
+
+    Private Sub DisplayFBTCategoryForm(ByVal AA As AccountingAllocation)
+    End Sub
+
+    Private Sub DisplayFBTPaymentDetailsForm(ByVal IsFromCheckBox As Boolean)
+    End Sub
+
+    Private Sub DisplayInterestDetailsForm(ByVal iRow As Integer, ByVal AA As AccountingAllocation)
+    End Sub
+
+    Private Function DisplayInventoryAllocationForm(ByVal rowIndex As Integer, ByVal AA As AccountingAllocation) As Boolean
+    End Function
+
+    Private Sub DisplayNewVoucherNumber()
+    End Sub
+
+    Private Sub DisplayServiceTaxBillwiseForm(ByVal AA As AccountingAllocation, ByVal rowindex As Integer, Optional ByVal IsJournal As Boolean = False, Optional ByVal IsFromTDS As Boolean = False)
+    End Sub
+
+    Private Function DisplayServiceTaxClassForm(ByVal AA As AccountingAllocation) As Boolean
+    End Function
+
+    Private Function DisplayServiceTaxDetailsForm(ByVal rowIndex As Integer, ByVal AA As AccountingAllocation) As Boolean
+    End Function
+
+    Private Function DisplayServiceTaxForms(ByVal AA As AccountingAllocation, ByVal rowIndex As Integer) As Boolean
+    End Function
+
+    Private Function DisplayServiceTaxTypeOfPaymentForm(ByVal AA As AccountingAllocation, ByVal iRow As Integer) As Boolean
+    End Function
+
+    Private Function DisplayServiceTaxPaymentPeriodForm() As Boolean
+    End Function
+
+    Private Function DisplayTCSTaxDetailsForm(ByVal RowIndex As Integer, ByVal ColIndex As Integer, ByVal AA As AccountingAllocation) As Boolean
+    End Function
+
+    Private Function DisplayTDSForm(ByVal rowIndex As Integer, ByRef isRowAdd As Boolean) As Boolean
+    End Function
+
+    Private Function DisplayTDSFormforJournal(ByVal AA As AccountingAllocation, ByVal rowIndex As Integer) As Boolean
+    End Function
+
+    Private Function DisplayTDSFormforPayment(ByVal AA As AccountingAllocation, ByVal rowIndex As Integer) As Boolean
+    End Function
+
+    ''' <summary>
+    ''' Needs at least four arguments; a three-argument call can only bind to the
+    ''' AccountingAllocation overload below.
+    ''' </summary>
+    Private Function DisplayVatTaxClassForm(ByVal irow As Integer, ByVal AmountTocalculate As Decimal, ByVal DefaultVatClass As Integer, ByVal IsPurSale As Boolean, Optional ByVal IsCst As Boolean = False, Optional ByVal HasPurchaseLedger As Boolean = False, Optional ByVal IsDrNoteCrNoteFromVoucherMode As Boolean = False, Optional ByVal HasSalesLedger As Boolean = False) As Boolean
+    End Function
+
+    Private Function DisplayVatTaxClassForm(ByVal irow As Integer, ByVal AmountTocalculate As Decimal, ByVal AA As AccountingAllocation) As Boolean
+    End Function
+
+    Private Function DrCrStyleRow(ByVal rowIndex As Integer, ByVal IsDr As Boolean, Optional ByVal AA As AccountingAllocation = Nothing) As Integer
+    End Function
+
+#End Region
+
+
+#Region "Public Methods"
+
+    Public Sub EmptyFill() Implements ITransaction.EmptyFill
+    End Sub
+
+    Private Sub emptyMemorize()
+    End Sub
+
+
+    Public Sub FeaturesChanged() Implements BELMEVEL.ITrackFeatures.FeaturesChanged
+    End Sub
+
+#End Region
+
+
+#Region "Private Methods"
+
+    Private Sub ExecuteOnlyOnce(ByVal voucherDate As DateTime)
+
+
+    End Sub
+
+    Private Sub FillData(ByVal iVouchersID As Integer)
+
+
+
+    End Sub
+
+    Private Sub FillFormtoIssue()
+    End Sub
+
+    Private Sub FillFormtoReceive()
+
+    End Sub
+
+    Private Sub FillPartyLedgerComboForSingleEntry()
+
+    End Sub
+    Private Sub FillProjectDataTable()
+
+    End Sub
+    Private Sub FillPartyLedgerCombo(Optional ByVal sSQL As String = "")
+    End Sub
+
+    Private Sub FillUsedForCombo()
+    End Sub
+
+    Private Function FindCreditAdjustmentRow() As Integer
+    End Function
+
+    Private Function FindCreditAdjustmentRow(ByVal rowindex As Integer) As Integer
+    End Function
+
+    Private Function FindNarrationRow(ByVal Rowindex As Integer) As Integer
+    End Function
+
+
+    Private Function GetAccountingAllocationObject(ByVal rowIndex As Integer) As AccountingAllocation
+    End Function
+
+    Private Function GetAmountToCalulateTDS(ByVal TDSTaxLedger As Integer) As Decimal
+
+    End Function
+
+    Private Function GetDataTableForBankCash() As DataTable
+
+    End Function
+    Private Function GetDataTableForForexClass(ByVal rowIndex As Integer) As DataTable
+
+    End Function
+    Private Function GetDataTableForInterestActivatedLedgers() As DataTable
+    End Function
+
+    Private Function GetDataTableForLedger(ByVal rowIndex As Integer, ByVal sDrCr As String) As DataTable
+    End Function
+
+    Private Function GetDataTableForVoucherClass(ByVal rowIndex As Integer, ByVal sDrCr As String) As DataTable
+    End Function
+
+    Private Function GetGainLossAmount(ByVal LedgerID As Integer) As Decimal
+
+    End Function
+    Private Function GetInventoryAllocationsForVoucher(ByVal iLedgerID As Integer, ByVal iVoucherID As Integer) As DRADEREL.InventoryAllocations
+
+    End Function
+
+    Private Function GetLedgerIdAndAmount(ByVal rowIndex As Integer) As ArrayList
+    End Function
+    Private Function GetNumberOfLedgerEntriesInVoucher() As Integer
+
+    End Function
+
+    Private Function GetPartyAllocationObject() As DRADEREL.AccountingAllocation
+    End Function
+
+
+
+    Private Sub GetPartyLedgerID()
+    End Sub
+    Private Sub GetPartyLedgerID(ByRef PartyLedgerID As Integer)
+
+    End Sub
+
+    Private Function GetProperty(ByVal rowIndex As Integer, ByVal key As Object) As Object
+        Return Nothing
+    End Function
+
+    Private Sub GetAmountAndIdServiceTax(ByVal ServiceCategoryID As Integer, ByRef lId As Integer, ByRef sAmount As Decimal)
+
+    End Sub
+
+    Private Function GetServiceTaxDetails(ByVal sId As Integer, ByVal LedgerId As Integer, ByVal rowIndex As Integer) As TaxBillAllocations
+
+    End Function
+
+    Private Function GetServiceTaxLedgerTotalAmount(ByVal rowindex As Integer) As Decimal
+
+    End Function
+
+    Private Function GetTaxLedgerAmount(ByVal rowIndex As Integer, ByVal TaxLedgerId As Integer, ByVal LederIdAmount As ArrayList) As Decimal
+
+    End Function
+    Private Function GetTaxLedgerIdAmount(ByVal rowIndex As Integer) As ArrayList
+    End Function
+
+    Private Sub GetTDSTaxLedgerID(ByVal Name As String, ByRef TaxID As Integer, ByRef Rate As Decimal)
+    End Sub
+
+    ''' <summary>
+    ''' No As clause, so the return type is Object; callers get a boxed value that Option Strict Off
+    ''' converts implicitly at the call site, at run time.
+    ''' </summary>
+    Private Function GetTotalAmountForPartyLedger()
+
+    End Function
+
+
+    Private Function GetVATTaxClassificationforVoucher(ByVal TaxClassificationID As Integer, ByVal AssessableAmount As Decimal, ByVal IsDeemedPositive As Boolean, ByVal LedgerID As Integer) As DRADEREL.AccountingAllocations
+
+    End Function
+
+    Private Function GetVoucherAmountForTDS(ByVal TDSTaxLedger As Integer, ByVal IsAgenstRef As Boolean) As Decimal
+
+    End Function
+
+    Private Function GetRateForTDS() As Decimal
+
+    End Function
+
+    Private Function GetVoucherID(ByVal LedgerID As Integer) As Integer
+        Dim VoucherID As Integer
+
+        Return VoucherID
+    End Function
+
+    Private Function GetVoucherIDList() As String
+
+
+    End Function
+
+    Private Sub SetProjectID()
+    End Sub
+
+    Private Sub GetVoucherObject()
+    End Sub
+
+    Private Function GetVoucherTypeID(ByVal VouchersID As Integer) As Integer
+
+    End Function
+
+    Public Function GetWindowID() As String Implements BELMEVEL.IWindowID.GetWindowID
+        Return Nothing
+    End Function
+
+    Private Function HasBankLedgerInVoucher() As Boolean
+
+    End Function
+
+    Private Function HasCashLedgerInCr() As Boolean
+
+    End Function
+
+    Private Function HasCreditAdjustmentRow(ByVal rowindex As Integer) As Boolean
+        Return False
+    End Function
+
+    Private Function HasPurchaseSalesLedger(ByVal LedgerId As Integer, ByVal Abbr As String) As Boolean
+
+
+    End Function
+
+    Private Function IfTotalsNotEqualThenAddNewRow(ByVal rowIndex As Integer, ByVal bFromNarrationRow As Boolean) As Boolean
+
+    End Function
+
+    Private Sub InitializeGrid()
+    End Sub
+
+    Private Sub InsertBillwiseRow(ByVal rowindex As Integer, ByVal TBL As TaxBillAllocations)
+
+
+    End Sub
+
+    Private Function IsBalanceToBeShownInRed(ByVal dAmount As Decimal, ByVal LedgerID As Integer) As Boolean
+
+    End Function
+
+
+    Private Function IsCompoundInterest() As Boolean
+
+
+    End Function
+
+    Private Function IsCSTSelected(ByRef TaxClassificationID As Integer) As Boolean
+        Return False
+    End Function
+
+    Private Function IsDebitCreditAmountMatched(ByVal iRow As Integer) As Boolean
+
+        Return False
+    End Function
+
+    Private Function FindNextLedgerRow(ByVal iRow As Integer) As Integer
+
+
+    End Function
+    ''' <summary>
+    ''' DebuggerHidden: the debugger neither steps into this method nor stops on breakpoints inside
+    ''' it; remove the attribute to debug it.
+    ''' </summary>
+    <System.Diagnostics.DebuggerHidden()> Private Function IsFirstRow(ByVal rowIndex As Integer, ByVal sDrCr As String) As Boolean
+
+    End Function
+
+    Private Function IsForexClassSelected() As Boolean
+        Return False
+    End Function
+
+    Private Function IsInterestClassSelected() As Boolean
+    End Function
+
+    ''' <summary>
+    ''' DebuggerHidden: breakpoints here are not hit and stepping passes over the call.
+    ''' </summary>
+    <System.Diagnostics.DebuggerHidden()> Private Function IsLastRow(ByVal rowIndex As Integer) As Boolean
+
+
+    End Function
+
+
+    Private Function IsLedgerOfTypeCashBank(ByVal LedgerID As Integer) As Boolean
+    End Function
+
+    ''' <summary>
+    ''' DebuggerHidden: always returns False, and the debugger will not step into it.
+    ''' </summary>
+    <System.Diagnostics.DebuggerHidden()> Private Function IsPreAllocateMode() As Boolean
+        Return False
+    End Function
+
+    Private Function IsTDSJournalEntry() As Boolean
+
+
+    End Function
+    Private Function IsTDSLedgerInFirstRow() As Boolean
+
+
+    End Function
+
+    Private Function IsTDSLedgerUsedInBillWise(ByVal TaxLedgerID As Integer, ByRef bIsAgstRef As Boolean) As Boolean
+    End Function
+
+    Private Function IsTDSPaymentEntry() As Boolean
+
+
+    End Function
+
+    Private Function IsTDSTaxLedgerExists(ByVal TDSTaxLedger As Integer, ByVal rowIndex As Integer) As Boolean
+
+
+        Return False
+
+    End Function
+    Private Function IsUseforVat() As Boolean
+
+    End Function
+
+    Private Function IsVATSelected() As Boolean
+    End Function
+
+    Private Function LoadInventoryAllocationForm(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal AA As AccountingAllocation) As Boolean
+    End Function
+
+    Protected Overrides Sub LoadVoucher(ByVal VouchNo As Integer)
+
+
+    End Sub
+    ''' <summary>
+    ''' A boxed Integer held in an Object variable binds here at compile time, not to the Integer
+    ''' overload above.
+    ''' </summary>
+    Protected Overrides Sub LoadVoucher(ByVal obj As Object)
+
+    End Sub
+
+    Protected Overrides Sub Memorize()
+
+    End Sub
+
+
+    Private Sub OnVoucherTypeChange()
+
+    End Sub
+    Private Sub VisibleNameOnReceipt()
+
+    End Sub
+
+
+    Private Sub VisibleInvisibleChequeNoPanle()
+
+    End Sub
+
+    Private Function PostProcessingOld(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal ledgerID As Integer, ByVal EnteredAmount As Decimal) As Boolean
+    End Function
+    Private Function PostProcessing(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal AA As AccountingAllocation) As Boolean
+    End Function
+
+    Protected Overrides Sub PreviewVoucher()
+    End Sub
+
+    ''' <summary>
+    ''' ProcessCmdKey runs before KeyDown events. Returning True marks the key as handled, so it
+    ''' never reaches the focused control, grd_KeyDown or frmVoucher_KeyDown.
+    ''' </summary>
+    Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
+
+    End Function
+
+    Private Sub RefreshDetailsRow(ByVal rowIndex As Integer)
+
+    End Sub
+
+#End Region
+
+    Private Sub RemoveDetailRowsOfLedger(ByVal rowIndex As Integer)
+    End Sub
+
+
+    Private Sub RemoveLedgerRow(ByVal rowIndex As Integer)
+
+    End Sub
+
+    ''' <summary>
+    ''' The grd parameter shadows the form's grd field, so inside this method grd means the grid
+    ''' passed in; the form's own grid needs Me.grd.
+    ''' </summary>
+    Private Sub ResizeGridsForView(ByVal iStartCol As Integer, ByVal grd As Syncfusion.Windows.Forms.Grid.GridControl, ByVal adjustFreeWidthInCol As Integer)
+    End Sub
+
+    ''' <summary>
+    ''' DebuggerHidden: breakpoints inside are ignored by the debugger.
+    ''' </summary>
+    <System.Diagnostics.DebuggerHidden()> Private Function RowPosition(ByVal rowIndex As Integer, ByVal sDrCr As String) As Integer
+
+    End Function
+
+    Protected Overrides Sub Save()
+
+    End Sub
+
+    Private Function SequenceFormLoad(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal ledgerID As Integer) As Boolean
+
+
+    End Function
+
+    ''' <summary>
+    ''' With Option Strict Off, a call passing one Decimal binds to the Integer overload below by
+    ''' narrowing, so the amount is rounded into an ID (1234.5 becomes 1234). An amount has to go
+    ''' through this two-argument form.
+    ''' </summary>
+    Private Sub SetCurBalanceOfLedgerCombo(ByVal dAmount As Decimal, ByVal bDummy As Boolean)
+
+    End Sub
+    ''' <summary>
+    ''' Takes a ledger ID; see the overload above for how a lone Decimal argument also lands here.
+    ''' </summary>
+    Private Sub SetCurBalanceOfLedgerCombo(ByVal ID As Integer)
+    End Sub
+    Private Sub SetDefaultValuesInDRADERELObject()
+
+    End Sub
+
+    Private Sub SetFormToIssue(ByVal TaxclassificationID As Integer)
+
+    End Sub
+
+    Private Function ShowCreditLimitOld(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal ledgerId As Integer) As Boolean
+    End Function
+    Private Function ShowCreditLimit(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal AA As AccountingAllocation) As Boolean
+    End Function
+
+    Private Sub ShowCurrentBalance()
+    End Sub
+    ''' <summary>
+    ''' EnteredAmount defaults to 0, so omitting it and passing a real zero amount look the same
+    ''' inside the method.
+    ''' </summary>
+    Private Sub ShowCurrentBalance(ByVal rowIndex As Integer, ByVal ledgerID As Integer, Optional ByVal EnteredAmount As Decimal = 0)
+    End Sub
+
+    ''' <summary>
+    ''' The default -1 lies below iStartRow, so it never names a data row; it is what the method
+    ''' sees when the caller omits the argument.
+    ''' </summary>
+    Private Sub ShowDebitCreditTotal(Optional ByVal rowIndex As Integer = -1)
+    End Sub
+    Private Sub ShowNegativeCashBalance(ByVal rowIndex As Integer, ByVal colIndex As Integer)
+    End Sub
+    Private Sub ShowNegativeCashBalanceOld(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal ledgerID As Integer)
+    End Sub
+
+    Private Sub StyleCreditAdjustmentRow(ByVal RowIndex As Integer)
+
+    End Sub
+
+    ''' <summary>
+    ''' EnteredAmount defaults to 0, so an omitted amount and an entered zero are indistinguishable
+    ''' here.
+    ''' </summary>
+    Private Sub UpdateCurBalanceOfLedgerCombo(ByVal rowIndex As Integer, Optional ByVal EnteredAmount As Decimal = 0)
+    End Sub
+    ''' <summary>
+    ''' Id defaults to 0 when omitted; an explicit 0 looks identical.
+    ''' </summary>
+    Private Sub UpdateGridWithNewDataTables(Optional ByVal Id As Integer = 0)
+
+    End Sub
+    Private Sub ValidateBILLALLOCATIONS_LIST(ByVal BAL As BillAllocations, ByVal V As GeneralVoucher)
+
+    End Sub
+    Private Function ValidateGridDoubleEntry(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal sValue As String, ByVal iID As Integer) As Boolean
+
+    End Function
+
+    Private Function HaspnlPaymentPeriodSetVisible() As Boolean
+
+        Return False
+
+
+    End Function
+
+    Private Function IsVoucherClassSelectedInPymtRcptContra() As Boolean
+        Return False
+    End Function
+
+#Region "Form Events Handler"
+
+    ''' <summary>
+    ''' Both FormClosing and the Closing handler below receive cancelable arguments; setting
+    ''' e.Cancel in either keeps the form open.
+    ''' </summary>
+    Private Sub frmVoucher_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    End Sub
+
+    Private Sub frmVoucher_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub frmVoucher_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    End Sub
+    Private Sub frmVoucher_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+    ''' <summary>
+    ''' Closing is the older counterpart of FormClosing; WinForms raises both when the form closes.
+    ''' </summary>
+    Private Sub frmVoucher_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+#End Region
+
+
+#Region "Code for tds in payment voucher (for journal not done here)"
+    ''' <summary>
+    ''' Every member in this region is marked Obsolete without a message, so each call to one
+    ''' compiles with a warning only.
+    ''' </summary>
+    <System.Obsolete()> Private Function daycount(ByVal iid As Integer) As Integer
+
+
+    End Function
+
+    <System.Obsolete()> Private Function GetCurrentBalance(ByVal ledgerID As Integer) As Decimal
+
+    End Function
+
+    <System.Obsolete()> Private Function GetDrAmount(ByVal rowindex As Integer) As Decimal
+    End Function
+
+    <System.Obsolete()> Private Function GetLedgerAmount(ByVal rowIndex As Integer, ByVal TaxLedgerId As Integer, ByVal LederIdAmount As ArrayList) As Decimal
+    End Function
+
+    <System.Obsolete()> Private Function HasPartyAllocObjectAdded() As Boolean
+        Return False
+    End Function
+
+    <System.Obsolete()> Private Function IsFirstTDSLedgerForDeduction() As Boolean
+
+    End Function
+
+    <System.Obsolete()> Private Function IsServiceTaxDetails(ByVal TaxLedgerId As Integer, ByVal rowIndex As Integer) As Boolean
+
+        Return False
+    End Function
+
+    <System.Obsolete()> Private Function IsVoucherClassLedger(ByVal LedgerID As Integer) As Boolean
+
+    End Function
+
+    <System.Obsolete()> Private Function RoundOff(ByVal dNumber As Decimal, ByVal iRoundType As Integer, ByVal dLimit As Decimal) As Decimal
+    End Function
+
+
+#End Region
+
+#Region "DeprecatedFunctions"
+    ''' <summary>
+    ''' Same Obsolete marking as above; calls still compile, with a warning.
+    ''' </summary>
+    <System.Obsolete()> Private Function IsLedgerOfType(ByVal LedgerID As Integer) As Boolean
+
+    End Function
+
+    <System.Obsolete()> Private Function GetObject() As Object
+    End Function
+#End Region
+
+    Private Sub chkPaymentPeriod_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub chkPaymentPeriod_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+
+    End Sub
+
+    Private Sub cmbProject_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    End Sub
+
+    Private Sub cmbProject_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub txtNameOnReceipt_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+
+End Class

@@ -1,0 +1,164 @@
+Imports BELMEVEL.Masters.Interfaces
+''' <summary>
+''' A child record for a file's bytes, name, extension and path. The attribute is repeated here
+''' because SerializableAttribute does not pass down to subclasses.
+''' </summary>
+<Serializable()> _
+Public Class Attachment : Inherits BaseChildEntity : Implements IAttachment
+
+#Region "Constructors"
+Public Sub New(ByVal _view As AttachmentView, ByVal row As DataRow)
+
+        ' Chains to the view-only BaseChildEntity constructor. The two-argument overload there
+        ' throws NotSupportedException, so the row cannot be passed on.
+        MyBase.New(DirectCast(Nothing, BaseView))
+
+    End Sub
+Public Sub New(ByVal _view As AttachmentView)
+
+        MyBase.New(DirectCast(Nothing, BaseView))
+
+    End Sub
+#End Region
+
+#Region "Public Properties"
+Public ReadOnly Property View() As IAttachmentView Implements IAttachment.View
+Get
+Return Nothing
+End Get
+End Property
+
+    Public Property IsDisplayImage() As Boolean Implements IAttachment.IsDisplayImage
+        Get
+            Return False
+        End Get
+        Set(ByVal value As Boolean)
+
+        End Set
+    End Property
+
+    Public Property Data() As Byte() Implements IAttachment.Data
+        Get
+            Return Nothing
+        End Get
+        Set(ByVal value As Byte())
+
+        End Set
+    End Property
+
+    Public Property Extension() As String Implements IAttachment.Extension
+        Get
+            Return ""
+        End Get
+        Set(ByVal value As String)
+
+        End Set
+    End Property
+
+    Public Property FileName() As String Implements IAttachment.FileName
+        Get
+            Return ""
+        End Get
+        Set(ByVal value As String)
+
+        End Set
+    End Property
+
+    Public Property FilePath() As String Implements IAttachment.FilePath
+        Get
+            Return ""
+        End Get
+        Set(ByVal value As String)
+
+        End Set
+    End Property
+#End Region
+
+#Region "Public Methods"
+    Public Overrides Sub Save(ByVal parentId As Integer)
+    End Sub
+    Public Overrides Function IsValid() As Boolean
+        Return False
+    End Function
+
+    Protected Overrides Function GetView() As IBaseView
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' These are private, so they neither hide nor override anything. BaseChildEntity declares
+    ''' no InternalIsValid or InternalSave.
+    ''' </summary>
+    Private Function InternalIsValid() As Boolean
+        Return False
+    End Function
+
+    Private Function InternalSave() As Boolean
+        Return False
+    End Function
+
+    Public Overrides Function GetXML() As String
+Return ""
+    End Function
+#End Region
+End Class
+
+''' <summary>
+''' The owner constructors take any BaseEntity, so attachments are not tied to one record type,
+''' unlike the stock item alias views.
+''' </summary>
+<Serializable()> _
+Public Class AttachmentView : Inherits BaseChildView : Implements IAttachmentView
+
+#Region "Constructors"
+    Public Sub New(ByVal owner As BaseEntity, ByVal bLoadAllData As Boolean)
+        MyBase.New(DirectCast(Nothing, BaseEntity), "", "")
+    End Sub
+
+    Public Sub New(ByVal owner As BaseEntity)
+        MyBase.New(DirectCast(Nothing, BaseEntity), "", "")
+    End Sub
+
+    Public Sub New()
+        MyBase.New(DirectCast(Nothing, BaseEntity), "", "")
+
+    End Sub
+#End Region
+
+#Region "Private Method"
+    Private Sub AddFileObjectColumn()
+    End Sub
+#End Region
+
+#Region "Public Properties And Method"
+Public Overrides ReadOnly Property OwnerEntityFieldName() As String
+Get
+Return ""
+End Get
+End Property
+
+    Public Overrides Function GetByPrimaryKey(ByVal id As Integer) As IBaseEntity
+        Return Nothing
+    End Function
+
+Protected Overrides Function GetEntityFromDataRow(ByVal row As DataRow) As IBaseEntity
+Return Nothing
+End Function
+
+Public Overrides Sub Delete()
+End Sub
+
+Public Function CreateAttachment() As IAttachment Implements IAttachmentView.CreateAttachment
+Return Nothing
+End Function
+
+#End Region
+
+#Region "Protected Method"
+
+Protected Overrides Function GetViewQuery() As String
+Return ""
+End Function
+
+#End Region
+End Class

@@ -1,0 +1,68 @@
+''' <summary>
+''' SystemLib Component
+''' </summary>
+''' <remarks>
+''' BaseChildEntity
+''' </remarks>
+<Serializable()> _
+Public MustInherit Class BaseChildEntity : Inherits BaseEntity : Implements IBaseChildEntity
+	Protected Sub New(ByVal _view As BaseView, ByVal row As DataRow)
+		MyBase.New()
+		' Every call throws, so any subclass constructor that chains here fails at
+		' construction. Derived types must chain to New(_view) instead.
+		Throw New NotSupportedException("Using BaseChildEntity.New(_view, row) is Obsolete")
+	End Sub
+
+
+	Public Sub New(ByVal _view As BaseView)
+		MyBase.New()
+	End Sub
+
+#Region "Properties"
+	Public Overrides Property ErrorMessages() As System.Collections.ArrayList
+		Get
+			Return Nothing
+		End Get
+		Set(ByVal Value As System.Collections.ArrayList)
+		End Set
+	End Property
+
+	Public Property IsDelete() As Boolean Implements IBaseChildEntity.IsDelete
+		Get
+			Return False
+		End Get
+		Set(ByVal Value As Boolean)
+		End Set
+	End Property
+
+#End Region
+
+#Region "Public methods"
+	Public Overridable Sub Save(ByVal parentId As Integer)
+	End Sub
+
+	Public Overridable Function IsValid() As Boolean
+		Return False
+	End Function
+
+       Public Overridable Sub Delete()
+       End Sub
+
+       ''' <summary>
+       ''' Declared Overridable and bound to IBaseEntity.GetXML, so a call made through the
+       ''' interface reaches the subclass override.
+       ''' </summary>
+       Public Overridable Function GetXML() As String Implements IBaseEntity.GetXML
+           Return ""
+       End Function
+
+       Public Overridable Function GetXElement() As System.Xml.Linq.XElement
+           Return Nothing
+       End Function
+
+       Public Overridable Function LoadXML(ByVal doc As String) As Boolean
+           Return False
+       End Function
+
+#End Region
+   End Class

@@ -1,0 +1,72 @@
+''' <summary>
+''' SystemLib Component
+''' </summary>
+''' <remarks>
+''' BaseChildView
+''' </remarks>
+<Serializable()> _
+Public MustInherit Class BaseChildView : Inherits BaseView : Implements IBaseChildView
+#Region "Data Member"
+
+
+#End Region
+
+#Region "Properties"
+	''' <summary>
+	''' Friend limits this to code in the same assembly, while Overridable lets each child view
+	''' report its own owner.
+	''' </summary>
+	Friend Overridable ReadOnly Property OwnerEntity() As IBaseEntity
+		Get
+			Return Nothing
+		End Get
+	End Property
+
+	Public Overrides Function GetByPrimaryKey(ByVal primaryKey As Integer) As IBaseEntity
+		Return Nothing
+	End Function
+
+#End Region
+
+#Region "Constructors"
+	' This constructor call the Base Constructor with additonal parameters
+	' which make  specify if you wish to Load All Column in Views or only Primary Key
+	Public Sub New(ByVal owner As BaseEntity, ByVal sTableName As String, ByVal sPrimaryKeyFieldName As String, ByVal bLoadAllData As Boolean)
+		MyBase.New("", "")
+
+	End Sub
+
+	' This overload of constructor only take Primary key of the table
+	Public Sub New(ByVal owner As BaseEntity, ByVal sTableName As String, ByVal sPrimaryKeyFieldName As String)
+		MyBase.New("", "")
+	End Sub
+
+#End Region
+
+#Region "Public Methods"
+	Public Function IsValid() As Boolean Implements IBaseChildView.IsValid
+		Return False
+	End Function
+
+	Public Sub Update(ByVal parentID As Integer) Implements IBaseChildView.Update
+	End Sub
+
+	Public Overridable Sub Delete()
+	End Sub
+
+#End Region
+
+#Region "Protected Methods"
+	Protected Overrides Function GetViewQuery() As String
+		Return ""
+	End Function
+
+	''' <summary>
+	''' Chaining keeps the BaseView disposal in the path for every child view that inherits
+	''' this.
+	''' </summary>
+	Public Overrides Sub Dispose()
+		MyBase.Dispose()
+	End Sub
+#End Region
+End Class

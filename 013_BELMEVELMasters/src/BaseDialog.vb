@@ -1,0 +1,25 @@
+Public Class BaseDialog
+    Inherits DevExpress.XtraEditors.XtraForm
+    Public QuitUnConditionally As Boolean
+
+    Event CloseUnConditionally(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    ''' <summary>
+    ''' ByRef lets a handler set Cancel or replace the args object.
+    ''' </summary>
+    Event Accept(ByVal sender As Object, ByRef e As System.ComponentModel.CancelEventArgs)
+
+    Public Sub New()
+        MyBase.New()
+    End Sub
+
+    ''' <summary>
+    ''' Every key is reported unhandled and the base is skipped.
+    ''' </summary>
+    Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyCode As System.Windows.Forms.Keys) As Boolean
+        Return False
+    End Function
+
+    Private Sub BaseDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    End Sub
+
+End Class

@@ -1,0 +1,74 @@
+Public Class BaseDialog2
+    Inherits DevExpress.XtraEditors.XtraForm
+    Public QuitUnConditionally As Boolean
+
+    Event CloseUnConditionally(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    ''' <summary>
+    ''' Declared ByRef, so a handler can set Cancel or even replace the args object that the raising
+    ''' code then reads.
+    ''' </summary>
+    Event Accept(ByVal sender As Object, ByRef e As System.ComponentModel.CancelEventArgs)
+
+    Enum DialogColorScheme
+        Blue
+        Yellow
+    End Enum
+
+    Private mDialogColorScheme As DialogColorScheme
+    <System.ComponentModel.Category("Appearance")> _
+    Property ColorScheme() As DialogColorScheme
+        Get
+            Return DialogColorScheme.Blue
+        End Get
+        Set(ByVal Value As DialogColorScheme)
+
+        End Set
+    End Property
+
+    Public Sub New()
+        MyBase.New()
+    End Sub
+
+    Private Sub BaseDialog_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub ButtonOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub ButtonCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub BaseDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub BaseDialog_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+
+    ''' <summary>
+    ''' Returning False without calling the base reports every key as unhandled, so each one goes on
+    ''' to normal dispatch.
+    ''' </summary>
+    Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyCode As System.Windows.Forms.Keys) As Boolean
+        Return False
+    End Function
+
+    Protected Sub OnAccept()
+    End Sub
+
+    Protected Sub OnCloseUnConditionally()
+    End Sub
+
+    ''' <summary>
+    ''' These base hooks are empty, so overrides need not call MyBase. AfterMasterSave2 passes the
+    ''' save details in an args object rather than a flag.
+    ''' </summary>
+    Protected Overridable Sub AfterMasterSave(ByVal bSaveFromVoucher As Boolean)
+    End Sub
+
+    Protected Overridable Sub AfterMasterSave2(ByVal e As MasterSaveEventArgs)
+    End Sub
+
+    Protected Overridable Sub AfterMasterClose(ByVal e As MasterSaveEventArgs)
+    End Sub
+
+End Class

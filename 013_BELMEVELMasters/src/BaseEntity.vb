@@ -1,0 +1,139 @@
+Imports BELMEVEL.Masters.Constants
+Imports System.ComponentModel
+Imports BELMEVEL.Masters.Interfaces
+
+''' <summary>
+''' Root of all records. SerializableAttribute is not inherited, so every derived entity and
+''' view must repeat it, or binary serialization of that subclass fails.
+''' </summary>
+<Serializable()> _
+Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INotifyPropertyChanged
+#Region "Constructors"
+    Public Sub New()
+
+    End Sub
+#End Region
+
+#Region "Data Member"
+
+#End Region
+
+#Region "Events"
+    Public Custom Event PropertyChanged As PropertyChangedEventHandler Implements INotifyPropertyChanged.PropertyChanged
+        AddHandler(ByVal value As PropertyChangedEventHandler)
+        End AddHandler
+        RemoveHandler(ByVal value As PropertyChangedEventHandler)
+        End RemoveHandler
+        RaiseEvent(ByVal sender As Object, ByVal e As PropertyChangedEventArgs)
+        End RaiseEvent
+    End Event
+
+    Protected Sub FirePropertyChanged(ByVal propertyName As String)
+
+    End Sub
+#End Region
+
+#Region "Property with out Definition"
+    ''' <summary>Property to find if entity is being saved</summary>
+    Public Property IsSaving() As Boolean
+        Get
+            Return False
+        End Get
+        Friend Set(ByVal Value As Boolean)
+
+        End Set
+    End Property
+
+    Public Overridable Property ErrorMessages() As System.Collections.ArrayList
+        Get
+            Return Nothing
+        End Get
+        Set(ByVal Value As System.Collections.ArrayList)
+
+        End Set
+    End Property
+
+#End Region
+
+#Region "Property With Definition"
+    Public ReadOnly Property GUID() As String
+        Get
+            Return ""
+        End Get
+    End Property
+
+    Public Overridable ReadOnly Property PrimaryKey() As Integer
+        Get
+            Return Nothing
+        End Get
+    End Property
+
+    Public ReadOnly Property IsAddMode() As Boolean Implements IBaseEntity.IsAddMode
+        Get
+            Return False
+        End Get
+    End Property
+
+    Public Property UDF(ByVal name As String) As Object
+        Get
+            Return Nothing
+        End Get
+        Set(ByVal value As Object)
+
+        End Set
+    End Property
+#End Region
+
+#Region "Public methods"
+Public Function GetLastError() As String
+Return ""
+End Function
+
+    Protected Overridable Sub SetDefault()
+
+    End Sub
+
+Public Function CompareTo(ByVal compareToEntity As Object) As Integer Implements IComparable.CompareTo
+Return Nothing
+    End Function
+
+    Protected Overridable Function GetView() As IBaseView Implements IBaseEntity.GetView
+        Return Nothing
+    End Function
+
+    Protected Sub LoadSingleRowFromDatabase(ByVal iPrimaryKey As Integer)
+
+    End Sub
+
+    ''' <summary>
+    ''' Overrides should chain to MyBase.Dispose(disposing) so that cleanup further up the
+    ''' hierarchy still runs.
+    ''' </summary>
+    Protected Overridable Sub Dispose(ByVal disposing As Boolean)
+    End Sub
+
+Public Sub Dispose() Implements IDisposable.Dispose
+
+' Standard dispose pattern: Dispose(True) runs the overridable cleanup including
+' managed resources. SuppressFinalize then stops a finalizer from running the cleanup
+' a second time.
+Dispose(True)
+GC.SuppressFinalize(Me)
+
+End Sub
+
+    Public Function RegExValidator(ByVal value As String, ByVal expression As String) As Boolean
+        Return False
+    End Function
+
+    Private Sub getUDFCollection()
+
+    End Sub
+
+    Public Function saveUDFData(ByVal iPrimaryKey As Integer) As Boolean
+        Return False
+    End Function
+
+#End Region
+
+End Class

@@ -1,0 +1,137 @@
+Imports BELMEVEL.Masters.Constants
+Imports System.ComponentModel
+Imports BELMEVEL.Masters.Interfaces
+''' <summary>
+''' Root for top-level records that save and delete on their own, export XML, keep version
+''' history and copy to another company.
+''' </summary>
+<Serializable()> _
+Public MustInherit Class BaseMasterEntity : Inherits BaseEntity : Implements IBaseMasterEntity
+
+#Region "Declaration of the event and its Argument"
+    ''' <summary>
+    ''' These events are Shared, so a handler attached once applies to all master entities, not
+    ''' to one instance; sender identifies the entity. The ByRef CancelEventArgs lets a Before
+    ''' handler set Cancel on the arguments the raiser passed in.
+    ''' </summary>
+    Public Shared Event BeforeSave(ByVal sender As Object, ByRef e As CancelEventArgs)
+    Public Shared Event AfterSave(ByVal Sender As Object)
+    Public Shared Event BeforeDelete(ByVal sender As Object, ByRef e As CancelEventArgs)
+    Public Shared Event AfterDelete(ByVal Sender As Object)
+
+#End Region
+
+#Region "Constructors"
+Public Sub New(ByVal _view As BaseView, ByVal row As DataRow)
+MyBase.New()
+' Every call throws, so derived constructors have to chain to New(_view).
+Throw New NotSupportedException("Using BaseMaster.New(_view, row) is Obsolete")
+
+End Sub
+
+Public Sub New(ByVal _view As BaseView)
+MyBase.New()
+
+End Sub
+
+#End Region
+
+#Region "Procted Methods for deriving class"
+''' <summary>
+''' RaiseEvent on these shared events compiles only inside BaseMasterEntity. A derived class
+''' cannot raise them directly and has to call these protected members.
+''' </summary>
+Protected Sub FireBeforeSave(ByVal sender As Object, ByRef e As System.ComponentModel.CancelEventArgs)
+
+End Sub
+
+Protected Sub FireAfterSave(ByVal sender As Object)
+
+End Sub
+
+Protected Sub FireBeforeDelete(ByVal sender As Object, ByRef e As System.ComponentModel.CancelEventArgs)
+
+End Sub
+
+Protected Sub FireAfterDelete(ByVal sender As Object)
+
+End Sub
+#End Region
+
+#Region "Properties"
+#End Region
+
+#Region "Public methods"
+Public Overridable Sub Reload()
+
+End Sub
+
+    Protected Friend Overridable Sub PostSaveSucceededProcess() Implements IBaseMasterEntity.PostSaveSucceededProcess
+    End Sub
+
+    Public Overrides Function Equals(ByVal obj As Object) As Boolean
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Declared Overridable and bound to IBaseEntity.GetXML, so interface callers reach the
+    ''' subclass version.
+    ''' </summary>
+    Public Overridable Function GetXML() As String Implements IBaseEntity.GetXML
+        Return ""
+    End Function
+
+    Public Overridable Function LoadXML(ByVal doc As String) As Boolean
+        Return False
+    End Function
+
+    Public Overridable Sub Delete()
+
+    End Sub
+
+    Public Overridable Function IsValid() As Boolean
+        Return False
+    End Function
+
+    Public Overridable Sub Save()
+
+    End Sub
+
+    ''' <summary>
+    ''' This method save the record in the Version Hisotry database
+    ''' </summary>
+    '''<param name="windowID">Window ID - Should match with the control.Id in the application</param>
+    ''' <param name="IsDeleted">True when called from delete methods.</param>
+    ''' <remarks></remarks>
+    Public Sub SaveVersionHistory(ByVal windowID As String, Optional ByVal IsDeleted As Boolean = False, Optional ByVal name As String = "")
+
+    End Sub
+
+Public Function CopyTo(ByVal PrimaryKey As Integer, ByVal DestinationCompany As ICompanyAccount) As Boolean Implements IBaseMasterEntity.CopyTo
+Return False
+End Function
+
+''' <summary>
+''' Add Dispose method to Dispose Views objects
+''' </summary>
+''' <param name="disposing"></param>
+Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+' Chaining keeps Dispose(disposing) from BaseEntity running after this class's own
+' handling.
+MyBase.Dispose(disposing)
+End Sub
+
+Protected Function Clear() As Boolean
+Return False
+End Function
+    ''' <summary>
+    ''' Get XElement Object for the current object.
+    ''' </summary>
+    ''' <returns></returns>
+    Public Overridable Function GetXElement() As System.Xml.Linq.XElement Implements Interfaces.IBaseEntity.GetXElement
+        Return Nothing
+    End Function
+
+#End Region
+
+End Class

@@ -1,0 +1,196 @@
+Imports System.Data.OleDb
+Imports DevExpress.XtraTreeList.Nodes
+
+
+''' <summary>
+''' Lets the user tick account groups in a tree. The tree is bound to the group rows held in ds.
+''' </summary>
+Public Class FrmAutoLedger
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Dim ds As DataSet
+
+#Region "Initialization of Accounts Tree on Load"
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If Not Me.VerifySecurity Then Me.AccessDenied()
+        Cursor = Cursors.AppStarting
+        InitData()
+        Cursor = Cursors.Default
+    End Sub
+
+#End Region
+
+    ''' <summary>
+    ''' If SP_GetGroupLedgerInfo returns Nothing, the tree stays unbound, and
+    ''' tlAccounts_CustomDrawNodeCell exits early.
+    ''' </summary>
+    Private Sub InitData()
+        'Get the Groups in DataSet
+        Me.ds = objCOM.SP_GetGroupLedgerInfo(0)
+
+        If Not ds Is Nothing Then
+            'Set the DataField and Caption
+            tlAccounts.KeyFieldName = "Group_ID"
+            ' Each row's Group_ParentID points at its parent's Group_ID, which gives the tree its
+            ' levels.
+            tlAccounts.ParentFieldName = "Group_ParentID"
+
+            'Now Assign the DataSet to TreeList
+            tlAccounts.DataSource = ds
+            ' Only the table named "V" in the DataSet feeds the tree.
+            tlAccounts.DataMember = "V"
+            tlAccounts.RefreshDataSource()
+
+            Dim I As Integer
+            ' Nodes holds only top-level nodes, so expanding each root opens the whole hierarchy.
+            For I = 0 To tlAccounts.Nodes.Count - 1
+                If tlAccounts.Nodes(I).ParentNode Is Nothing Then
+                    tlAccounts.Nodes(I).ExpandAll()
+                End If
+            Next
+
+        End If
+
+    End Sub
+
+#Region "Find Check State"
+    ''' <summary>
+    ''' Reads the first column of the bound row as the check state, for example 1 gives Checked.
+    ''' Anything that is not a DataRowView, including Nothing, counts as Unchecked.
+    ''' </summary>
+    Private Function GetCheckState(ByVal obj As Object) As CheckState
+        Dim row As DataRowView = TryCast(obj, DataRowView)
+        If obj Is Nothing OrElse row Is Nothing Then Return CheckState.Unchecked
+        Return CType(CInt(row(0)), CheckState)
+    End Function
+
+#End Region
+
+#Region "Supplementary Functions : Code for CheckBoxes with NodeCheck and Childcheck"
+
+    Private Sub SetCheckedNode(ByVal node As TreeListNode)
+        ' Toggles the node and pushes the same value up through every ancestor.
+        SetCheckedParentNodes(node, Not node.Checked)
+    End Sub
+
+    ''' <summary>
+    ''' Depth-first, so every descendant at any depth ends with the same state.
+    ''' </summary>
+    Private Sub SetCheckedChildNodes(ByVal node As TreeListNode, ByVal check As CheckState)
+        For Each n As TreeListNode In node.Nodes
+            n.Checked = check
+            SetCheckedChildNodes(n, check)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Recursion ends at the root, whose ParentNode is Nothing.
+    ''' </summary>
+    Private Sub SetCheckedParentNodes(ByVal node As TreeListNode, ByVal check As CheckState)
+        If node Is Nothing Then Return
+        Dim state As CheckState
+        Dim prevState As CheckState
+        node.Checked = check
+        prevState = state
+        state = GetCheckState(node)
+        SetCheckedParentNodes(node.ParentNode, check)
+    End Sub
+
+
+#End Region
+
+#Region "Drawing CheckBoxes"
+
+    Private Sub tlAccounts_CustomDrawNodeCell(ByVal sender As Object, ByVal e As DevExpress.XtraTreeList.CustomDrawNodeCellEventArgs) Handles tlAccounts.CustomDrawNodeCell
+        If Me.ds Is Nothing Then Exit Sub
+        ' Errors while drawing a cell are swallowed so painting carries on for the other cells.
+        Try
+            If e.Column.FieldName = "Select" Then
+
+                If TypeOf CObj(e.CellText) Is DBNull Then
+                    e.CellText = "False"
+                End If
+
+                If e.CellText.Equals("-1") Then
+                    ' Image index is the check state plus 4: Unchecked 0 gives 4, Checked 1 gives
+                    ' 5, Indeterminate 2 gives 6.
+                    e.NodeImageIndex = e.Node.CheckState + 4
+                Else
+                    ' Nodes.IndexOf finds top-level nodes only, so child nodes return -1 and are
+                    ' left alone.
+                    If Me.tlAccounts.Nodes.IndexOf(e.Node) = -1 Then
+                        Exit Sub
+                    End If
+                    Me.tlAccounts.Nodes(Me.tlAccounts.Nodes.IndexOf(e.Node)).StateImageIndex = 1
+                End If
+            End If
+        Catch
+        End Try
+
+    End Sub
+
+    Private Sub tlAccounts_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tlAccounts.KeyDown
+        ' 32 is the Space key. KeyData includes modifiers, so Shift+Space or Ctrl+Space does not
+        ' toggle.
+        If e.KeyData = 32 Then
+            SetCheckedNode(tlAccounts.FocusedNode)
+        End If
+    End Sub
+
+#End Region
+
+    Private Sub tlAccounts_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles tlAccounts.MouseDown
+
+    End Sub
+
+    Private Sub tlAccounts_GetStateImage(ByVal sender As Object, ByVal e As DevExpress.XtraTreeList.GetStateImageEventArgs) Handles tlAccounts.GetStateImage
+
+    End Sub
+
+
+    Private Sub InsertData(ByVal type As eLedgerType)
+
+    End Sub
+
+
+    Private Enum eLedgerType
+        DutiesAndTaxes
+        Sales
+        Purchase
+    End Enum
+
+    Private Sub AutoCreate()
+        'Use this code CODE FOR CREATING LEDGERS (AUTO ENTRY)
+        'Create all Tax Entries
+        InsertData(eLedgerType.DutiesAndTaxes)
+
+    End Sub
+
+    Private Sub cmdGenerate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGenerate.Click
+
+    End Sub
+
+    Private Sub LedgersTree_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        Select Case e.KeyData
+            Case Keys.Delete
+                If objCOM.MsgBox1("Do you want to delete account ledger?", "Account Ledger", Me) Then
+                    Try
+
+                    Catch ex As Exception
+
+                    End Try
+
+                End If
+            Case Keys.Enter
+
+        End Select
+    End Sub
+
+    Private Sub AccessDenied()
+    End Sub
+
+    Private Function VerifySecurity() As Boolean
+
+    End Function
+
+End Class

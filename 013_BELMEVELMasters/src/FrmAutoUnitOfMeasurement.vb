@@ -1,0 +1,127 @@
+Imports System.Data.OleDb
+
+
+''' <summary>
+''' Same checkable tree behaviour as FrmAutoLedger, for units of measure.
+''' </summary>
+Public Class FrmAutoUnitOfMeasurement
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Dim ds As DataSet
+
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If Not Me.VerifySecurity Then Me.AccessDenied()
+        Cursor = Cursors.AppStarting
+        InitData()
+        Cursor = Cursors.Default
+    End Sub
+
+    Private Sub InitData()
+
+    End Sub
+
+#Region "Find Check State"
+    ''' <summary>
+    ''' Column 0 of a DataRowView is read as the state. A non-row or Nothing gives Unchecked.
+    ''' </summary>
+    Private Function GetCheckState(ByVal obj As Object) As CheckState
+        Dim row As DataRowView = TryCast(obj, DataRowView)
+        If obj Is Nothing OrElse row Is Nothing Then Return CheckState.Unchecked
+        Return CType(CInt(row(0)), CheckState)
+    End Function
+
+#End Region
+#Region "Supplementary Functions : Code for CheckBoxes with NodeCheck and Childcheck"
+
+    Private Sub SetCheckedNode(ByVal node As DevExpress.XtraTreeList.Nodes.TreeListNode)
+        SetCheckedParentNodes(node, Not node.Checked)
+    End Sub
+
+    ''' <summary>
+    ''' Recurses into every descendant, depth-first.
+    ''' </summary>
+    Private Sub SetCheckedChildNodes(ByVal node As DevExpress.XtraTreeList.Nodes.TreeListNode, ByVal check As CheckState)
+        For Each n As DevExpress.XtraTreeList.Nodes.TreeListNode In node.Nodes
+            n.Checked = check
+            SetCheckedChildNodes(n, check)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Climbs parent by parent and stops once ParentNode is Nothing.
+    ''' </summary>
+    Private Sub SetCheckedParentNodes(ByVal node As DevExpress.XtraTreeList.Nodes.TreeListNode, ByVal check As CheckState)
+        If node Is Nothing Then Return
+        Dim state As CheckState
+        Dim prevState As CheckState
+        node.Checked = check
+        prevState = state
+        state = GetCheckState(node)
+        SetCheckedParentNodes(node.ParentNode, check)
+    End Sub
+
+#End Region
+
+#Region "Drawing CheckBoxes"
+
+    Private Sub tlAccounts_CustomDrawNodeCell(ByVal sender As Object, ByVal e As DevExpress.XtraTreeList.CustomDrawNodeCellEventArgs) Handles tlAccounts.CustomDrawNodeCell
+        Try
+            If e.Column.FieldName = "Select" Then
+
+                If TypeOf CObj(e.CellText) Is DBNull Then
+                    e.CellText = "False"
+                End If
+
+                If e.CellText.Equals("-1") Then
+                    ' Offset of 4 into the image list: Unchecked 4, Checked 5, Indeterminate 6.
+                    e.NodeImageIndex = e.Node.CheckState + 4
+                Else
+                    ' Only root nodes are found here; others return -1 and are skipped.
+                    If Me.tlAccounts.Nodes.IndexOf(e.Node) = -1 Then
+                        Exit Sub
+                    End If
+                    Me.tlAccounts.Nodes(Me.tlAccounts.Nodes.IndexOf(e.Node)).StateImageIndex = 1
+                End If
+            End If
+        Catch
+        End Try
+
+    End Sub
+
+    Private Sub tlAccounts_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tlAccounts.KeyDown
+        ' Key code 32 is Space with no modifiers.
+        If e.KeyData = 32 Then
+            SetCheckedNode(tlAccounts.FocusedNode)
+        End If
+    End Sub
+
+#End Region
+
+    Private Sub tlAccounts_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles tlAccounts.MouseDown
+    End Sub
+
+    Private Sub tlAccounts_GetStateImage(ByVal sender As Object, ByVal e As DevExpress.XtraTreeList.GetStateImageEventArgs) Handles tlAccounts.GetStateImage
+
+    End Sub
+
+
+#Region "----CODE FOR CREATING UNITS OF MEASURES (AUTO ENTRY)----"
+    Private Sub AutoCreate()
+    End Sub
+
+    Private Sub cmdGenerate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGenerate.Click
+    End Sub
+
+#End Region
+
+    Private Sub LedgersTree_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    End Sub
+
+    Private Sub AccessDenied()
+    End Sub
+
+    Private Function VerifySecurity() As Boolean
+
+    End Function
+
+End Class

@@ -1,0 +1,391 @@
+Imports BaseEntity = Analysis.PackageManagerAPI.BaseEntity
+Imports BaseEntityCollection = Analysis.PackageManagerAPI.BaseEntityCollection
+Imports System
+
+Imports DevExpress.Data
+Imports DevExpress.XtraGrid
+Imports DevExpress.XtraGrid.Columns
+Imports DevExpress.XtraGrid.Registrator
+Imports DevExpress.XtraGrid.Views
+Imports DevExpress.Utils.Menu
+Imports Syncfusion.XlsIO
+Imports System.Data.OleDb
+Imports System.Text.RegularExpressions
+Imports System.IO
+Imports System.Resources
+Imports log4net
+''' <summary>
+''' Reads rows of a worksheet into objTpdsStoreItem and objTpdsFs and writes related masters through
+''' IBaseEntityAdo. UpdateProgress is raised once per row with a percentage step.
+''' </summary>
+Public Class ImportFromExcel
+
+#Region "Raise update event for progressbar"
+
+    ''' <summary>
+    ''' Progress is an increment to add, not a running total.
+    ''' </summary>
+    Public Event UpdateProgress(ByVal Progress As Integer)
+
+    ' Define the logger.
+    Private sLog As LogFile
+#End Region
+
+#Region "Code for stock item import"
+
+    'this function imports the excel worksheet to database
+    Public Function ImportStockItem(ByVal sheet As IWorksheet) As Boolean
+        'raise expetion if the sheet is passed empty
+
+        If sheet Is Nothing Then
+            Throw New ArgumentNullException
+        End If
+
+        Dim p_IBaseEntityAdo As IBaseEntityAdo = New BaseEntityAdo()  'intialise a instance of BaseEntityAdo class
+        Dim RowCounter As Integer = 2 'intialise the starting rowcounter in excel to 2
+        Dim blnImported As Boolean = False 'assume that it is not imported to database
+        ' iLast is the row count used for progress: the first-column value of Rows(2) passed
+        ' through CInt. A non-numeric value there throws. A 0 makes 100 / iLast infinity, and CInt
+        ' then overflows.
+        Dim iLast As Integer = CInt(sheet.Rows(2).Range(1, 1).ExtendedValue) 'take the last value
+
+        'now loop to check if the last valueor activecell value is not nothing
+        'in each iteration take each value in activecell and check till we get nothing
+        While Not (sheet.Rows(RowCounter - 1).Range(1, 1).ExtendedValue = Nothing)
+            'raise manully an event to update progress bar
+            RaiseEvent UpdateProgress(CInt(100 / iLast))
+
+            'creating instances of each row , along with creating the reference of other objects
+            'When we will be creating StockItems, we have to create the reference of other objects
+            Dim drStkItem As Data.StockItemRow = objTpdsStoreItem.StockItem.NewStockItemRow()
+            drStkItem.StockItemName = CStr(sheet.Rows(RowCounter - 1).Range(1, 1).ExtendedValue)
+            drStkItem.NarrationName = CStr(sheet.Rows(RowCounter - 1).Range(1, 2).ExtendedValue)
+
+            'check conditions to add the stockgroup value in database
+            'not adding value if the textbox is empty
+            If sheet.Rows(RowCounter - 1).Range(1, 3).ExtendedValue Is Nothing Then
+                ' A required cell that is empty throws rather than skipping the row. Lookups
+                ' already sent to Update, for this row and earlier ones, stay written.
+                Throw New ConstraintException("Stock Group Cannot be empty in Excel File.")
+            Else
+                Dim DrStkGrp As Data.StockGroupRow = FetchStockGroupRow(CStr(sheet.Rows(RowCounter - 1).Range(1, 3).ExtendedValue))
+                DrStkGrp.Active = True
+                p_IBaseEntityAdo.Update(DrStkGrp)
+                drStkItem.StockGroupName = sheet.Rows(RowCounter - 1).Range(1, 3).ExtendedValue
+            End If
+
+            'checking conditions for adding stock category group
+            'val should be incremented
+
+            'add the reference of stock category with drStkItem
+            'checking if the stockgroup variable is not nothing
+            If sheet.Rows(RowCounter - 1).Range(1, 4).ExtendedValue Is Nothing Then
+                Throw New ConstraintException("Category Group Cannot be empty in Excel File.")
+            Else
+                Dim DrStkCatGrp As Data.StockCategoryRow = FetchStockCategoryRow(CStr(sheet.Rows(RowCounter - 1).Range(1, 4).ExtendedValue))
+                DrStkCatGrp.Active = True
+                p_IBaseEntityAdo.Update(DrStkCatGrp)
+                drStkItem.StockCategoryName = sheet.Rows(RowCounter - 1).Range(1, 4).ExtendedValue
+            End If
+
+            'creating the manufacture group
+            If sheet.Rows(RowCounter - 1).Range(1, 5).ExtendedValue Is Nothing Then
+                drStkItem.ManufacturerName = Nothing
+            Else
+                Dim drMFGGrp As Data.ManufacturerRow = FetchManufacturer(CStr(sheet.Rows(RowCounter - 1).Range(1, 5).ExtendedValue))
+                drMFGGrp.Active = True
+                drStkItem.ManufacturerName = sheet.Rows(RowCounter - 1).Range(1, 5).ExtendedValue
+                p_IBaseEntityAdo.Update(drMFGGrp)
+            End If
+
+            'defining the value for reordering level of stock item
+            If sheet.Rows(RowCounter - 1).Range(1, 6).ExtendedValue <> Nothing Then
+                drStkItem.ReorderLevel = CDec(sheet.Rows(RowCounter - 1).Range(1, 6).ExtendedValue)
+            Else
+                Throw New ConstraintException("Please enter Reorder Level in Excel File")
+            End If
+
+            'initialising the units co-efficient value, opening rate, openingdate
+            drStkItem.StockUOMCoefficient = 1
+            drStkItem.NumberOfUnits = 0
+            ' CBool turns an empty cell into False. Text that is not a Boolean throws.
+            drStkItem.BatchApplicable = CBool(sheet.Rows(RowCounter - 1).Range(1, 7).ExtendedValue)
+            drStkItem.SerialApplicable = False
+            drStkItem.RateOfConversion = 0
+
+            'Pick unitofmeasurement, alternate unit and its value by activecell to add values to databsae
+
+            'checking for unitofmeasure and adding to database
+            Dim objUOM As UnitsOfMeasure
+            Dim drUOM As Data.UnitsOfMeasureRow = objTpdsStoreItem.UnitsOfMeasure.NewUnitsOfMeasureRow() 'creating a new reference of objTpdsStoreItem for unitofmeasure
+            If sheet.Rows(RowCounter - 1).Range(1, 8).ExtendedValue Is Nothing Then
+                Throw New ConstraintException("Unit of Measure Cannot be empty in Excel File.")
+            Else
+                'creating a new instance of a unit of measure
+                objUOM = GenerateUnitOfMeasure(sheet.Rows(RowCounter - 1).Range(1, 8).ExtendedValue).UnitOfMeasure
+                drUOM = objUOM.UnitOfMeasureDataTable(0) 'assign the datatable value to store item column
+            End If
+
+            'copying the drUOM to UnitOfmeasureRow 
+            Dim UnitOfMeasureRow As Data.UnitsOfMeasureRow = objTpdsStoreItem.UnitsOfMeasure.NewUnitsOfMeasureRow()
+
+            UnitOfMeasureRow.Active = drUOM.Active
+            UnitOfMeasureRow.AddNew = drUOM.AddNew
+            UnitOfMeasureRow.UQC = drUOM.UQC
+            UnitOfMeasureRow.UnitOfMeasure = drUOM.UnitOfMeasure
+            UnitOfMeasureRow.BaseUnitID = drUOM.BaseUnitID
+            UnitOfMeasureRow.AlternateUnitID = drUOM.AlternateUnitID
+            UnitOfMeasureRow.CoefficientOfUnit = drUOM.CoefficientOfUnit
+            UnitOfMeasureRow.SymbolName = drUOM.SymbolName
+            UnitOfMeasureRow.Narration = drUOM.Narration
+            'if unit of measure does not exist already then add and update to measure dataset
+            If objTpdsStoreItem.UnitsOfMeasure.Select("UnitOfMeasure = '" & CStr(drUOM.UnitOfMeasure).Replace("'", "''") & "'").Length() = 0 Then
+                objTpdsStoreItem.UnitsOfMeasure.Rows.Add(UnitOfMeasureRow) 'update UnitofMeasureRow with new UnitOfMeasureRow
+                objTpdsStoreItem.UnitsOfMeasure.AcceptChanges() 'accept the changes
+                p_IBaseEntityAdo.Update(UnitOfMeasureRow)  'update to the database
+            End If
+
+            ' The alternate unit block runs only when both the alternate unit (9) and the
+            ' conversion (10) are filled. Otherwise the item gets ConversionRate 0 and no activate
+            ' date.
+            If Not sheet.Rows(RowCounter - 1).Range(1, 9).ExtendedValue Is Nothing AndAlso Not sheet.Rows(RowCounter - 1).Range(1, 10).ExtendedValue Is Nothing Then
+                Dim db As AlternateUnits.Unit
+
+                'instance of the DB class varible and intialises the db object with 1 value
+                Dim drAUOM As Data.UnitsOfMeasureRow 'initialises a datarow object for units
+                Dim objAUOM As UnitsOfMeasure 'intialises a unitsofmeasure object
+
+                'same logic for feeding the contents as per objUOM
+                If sheet.Rows(RowCounter - 1).Range(1, 9).ExtendedValue Is Nothing Then
+                    Throw New ConstraintException("Alternate Unit  Cannot be empty in Excel File.")
+                Else
+                    'check the condition for AlternateUnit not being empty and creating a unitofmeasure accordingly
+                    'and add to database
+                    objAUOM = GenerateUnitOfMeasure(CStr(sheet.Rows(RowCounter - 1).Range(1, 9).ExtendedValue)).UnitOfMeasure
+                    drAUOM = objAUOM.UnitOfMeasureDataTable(0)
+                End If
+
+                'accessing the value from the alternate row of activecell and feeding to database
+                db = GenerateUnitOfMeasure(CStr(sheet.Rows(RowCounter - 1).Range(1, 9).ExtendedValue)).AlternateUnit
+
+                'copy the values of drAUOM to AlternateUnitRow
+                Dim AlternateUnitRow As Data.UnitsOfMeasureRow = objTpdsStoreItem.UnitsOfMeasure.NewUnitsOfMeasureRow
+
+                'enforcing the value drAUOM in AlternateUnitRow
+                AlternateUnitRow.Active = drAUOM.Active
+                AlternateUnitRow.AddNew = drAUOM.AddNew
+                AlternateUnitRow.UQC = drAUOM.UQC
+                AlternateUnitRow.UnitOfMeasure = drAUOM.UnitOfMeasure
+                AlternateUnitRow.BaseUnitID = drAUOM.BaseUnitID
+                AlternateUnitRow.AlternateUnitID = drAUOM.AlternateUnitID
+                AlternateUnitRow.CoefficientOfUnit = drAUOM.CoefficientOfUnit
+                AlternateUnitRow.SymbolName = drAUOM.SymbolName
+                AlternateUnitRow.Narration = drAUOM.Narration
+                'updating the alternate unit to unitofmeasuredataset
+                If objTpdsStoreItem.UnitsOfMeasure.Select("UnitOfMeasure = '" & CStr(drAUOM.UnitOfMeasure).Replace("'", "''") & "'").Length() = 0 Then
+                    objTpdsStoreItem.UnitsOfMeasure.Rows.Add(AlternateUnitRow)
+                    objTpdsStoreItem.UnitsOfMeasure.AcceptChanges()
+                    p_IBaseEntityAdo.Update(AlternateUnitRow) 'update to the database
+                End If
+
+                'lets have a instance of alternateunit
+                Dim DrAlternateUnit As Data.AlternateUnitsRow = objTpdsStoreItem.AlternateUnits.NewAlternateUnitsRow 'drAlternateUnit instance of object TpdsStoreItem
+                DrAlternateUnit.ConversionForBase = CDec(sheet.Rows(RowCounter - 1).Range(1, 10).ExtendedValue)
+                DrAlternateUnit.ReorderValue = 0
+                DrAlternateUnit.BaseUnit = CStr(sheet.Rows(RowCounter - 1).Range(1, 8).ExtendedValue)
+                DrAlternateUnit.AlternateUnit = CStr(sheet.Rows(RowCounter - 1).Range(1, 9).ExtendedValue)
+                drStkItem.UOM = ""
+                p_IBaseEntityAdo.Update(DrAlternateUnit.AlternateUnitsRow)
+                ' ActivateOn is only read when an alternate unit is present. CDate throws if
+                ' column 11 is empty or not a date.
+                drStkItem.ActivateOn = CDate(sheet.Rows(RowCounter - 1).Range(1, 11).ExtendedValue)
+            Else
+                drStkItem.ConversionRate = 0
+                drStkItem.UOM = ""
+            End If
+
+            drStkItem.CreatedOn = Date.Now
+            drStkItem.CreatedBy = TPSecurity.LoggedinUser
+            drStkItem.ModifiedOn = Date.Now
+            drStkItem.ModifiedBy = TPSecurity.LoggedinUser
+            PrepareAuthorise(drStkItem)
+
+            'Reading the value of vat string for purchase/retail values
+            Dim drTax As Data.TaxesRow
+            If sheet.Rows(RowCounter - 1).Range(1, 14).ExtendedValue Is Nothing Then
+                Throw New ConstraintException("Vat Class cannot be empty")
+            Else
+                drTax = FetchVatClass(CStr(sheet.Rows(RowCounter - 1).Range(1, 14).ExtendedValue))
+                drTax.Active = True
+                p_IBaseEntityAdo.Update(drTax)
+            End If
+            ' drTax is always assigned here, because an empty column 14 throws before this line.
+            drStkItem.Tax_ID = drTax.Tax_ID
+            drStkItem.TaxName = drTax.TaxName
+
+            drStkItem.HSCode = CStr(sheet.Rows(RowCounter - 1).Range(1, 12).ExtendedValue)
+
+            ' Any failure assigning column 13 is swallowed, so a bad or empty cell leaves
+            ' SubItemOf unset without stopping the import.
+            Try
+                drStkItem.SubItemOf = sheet.Rows(RowCounter - 1).Range(1, 13).ExtendedValue
+            Catch ex As Exception
+            End Try
+
+            objTpdsStoreItem.StockItem.Merge(drStkItem.Table)
+            objTpdsStoreItem.StockItem.AcceptChanges()
+
+            RowCounter = RowCounter + 1
+        End While
+
+        blnImported = True
+        Return blnImported
+    End Function
+    'defining functions to generate unit of measure
+    Private Function GenerateUnitOfMeasure(ByVal symbolName As String) As IUnitOfMeasure
+        'initializing the paramters of unit of measure
+        Dim UOM As UnitsOfMeasure = FetchUnitOfMeasure(symbolName)
+        Dim objTxnMisc As New TxnMisc
+        ' Only the first row of the fetched table is used. Rows(0) throws if FetchUnitOfMeasure
+        ' returns an empty table.
+        Dim BaseUnit As AlternateUnits.Unit = objTxnMisc.CreateBaseUnit(CType(UOM.UnitOfMeasureDataTable.Rows(0), Data.UnitsOfMeasureRow))
+        Return BaseUnit
+    End Function
+#End Region
+
+#Region "Code for ledger"
+
+    Public Function ImportLedger(ByVal sheet As IWorksheet) As Boolean
+        If sheet Is Nothing Then
+            Throw New ArgumentNullException
+        End If
+        'the list selected on the import form decides which ledger fields are filled
+        Dim sEntity As String = ""
+        ' The entity name is read from the active form's combo. If the import form is not the
+        ' active form, sEntity stays "" and none of the Ledger Master fields below are filled.
+        Dim frmImport As frmImportFromExcel = TryCast(Form.ActiveForm, frmImportFromExcel)
+        If frmImport IsNot Nothing Then sEntity = frmImport.cmbEntity.Text
+        'initialise the base object with new instance of class
+        Dim p_IBaseEntityAdo As IBaseEntityAdo = New BaseEntityAdo()
+        'initialsise the starting value of rowcounter, it is incremeted by 1 if database addition is successfull
+        Dim RowCounter As Integer = 2
+        'assume that import is yet not completed
+        Dim blnImported As Boolean = False
+        'accessing the value from last row value of excel and updating its value to iLast variable
+        Dim iLast As Integer = CInt(sheet.Rows(2).Range(1, 1).ExtendedValue)
+        'start the loop to repeatedly execute for add to database for each rowvalue till the last value
+        While Not sheet.Rows(RowCounter - 1).Range(1, 1).ExtendedValue Is Nothing
+            'raise manully an event to update progress bar
+            RaiseEvent UpdateProgress(CInt(100 / iLast))
+
+            'creating a datarow for ledgerrow
+            Dim drLed As Data.LedgerRow = objTpdsFs.Ledger.NewLedgerRow
+            'initializing ledger row variables
+            drLed.LedgerName = CStr(sheet.Rows(RowCounter - 1).Range(1, 1).ExtendedValue)
+            'creating instances of each row , along with creating the reference of other objects
+            'When we will be creating Ledger, we have to create the reference of other objects
+            'add the reference of stock category with drStkItem
+            'checking if the stockgroup variable is not nothing
+            If sheet.Rows(RowCounter - 1).Range(1, 2).ExtendedValue Is Nothing Then
+                ' Column 2, the ledger group, is required for every ledger type.
+                Throw New ConstraintException("Ledger Group cannot be blank, please Enter Ledger Group name in Excel File")
+            Else
+                'updating ledger group name to excel file after creating instances new row
+                Dim drGrp As Data.GroupRow = FetchGroupRow(CStr(sheet.Rows(RowCounter - 1).Range(1, 2).ExtendedValue))
+                drGrp.Active = True
+                'if active then update it to the database
+                p_IBaseEntityAdo.Update(drGrp)
+                drLed.GroupName = CStr(sheet.Rows(RowCounter - 1).Range(1, 2).ExtendedValue)
+            End If
+
+            'Setting stock group and category group
+            'creating the manufacture group when they are empty
+            If sheet.Rows(RowCounter - 1).Range(1, 3).ExtendedValue Is Nothing Then
+                drLed.CreditAccCode = Nothing
+                drLed.CreditAccholder = Nothing
+                drLed.CreditAccName = Nothing
+                drLed.IFSCode = Nothing
+            Else
+                'if not updqate the values to excel same is for other sheet positions
+                Dim drMfg As Data.ManufacturerRow = FetchManufacturer(CStr(sheet.Rows(RowCounter - 1).Range(1, 3).ExtendedValue))
+                drMfg.Active = True
+                p_IBaseEntityAdo.Update(drMfg)
+                drLed.CreditAccCode = CStr(sheet.Rows(RowCounter - 1).Range(1, 4).ExtendedValue)
+                drLed.CreditAccholder = CStr(sheet.Rows(RowCounter - 1).Range(1, 5).ExtendedValue)
+                drLed.CreditAccName = CStr(sheet.Rows(RowCounter - 1).Range(1, 6).ExtendedValue)
+                drLed.IFSCode = CStr(sheet.Rows(RowCounter - 1).Range(1, 7).ExtendedValue)
+            End If
+
+            'add all other fields in drLed for active=true
+            drLed.Narration = ""
+            If sheet.Rows(RowCounter - 1).Range(1, 8).ExtendedValue IsNot Nothing Then
+                drLed.Narration = CStr(sheet.Rows(RowCounter - 1).Range(1, 8).ExtendedValue)
+            End If
+
+            'if selected entity is ledger master
+            If sEntity = "Ledger Master" Then
+                'initializes the datarow with the activecell value column
+                Dim drGrp As Data.GroupRow = FetchGroupRow(CStr(sheet.Rows(RowCounter - 1).Range(1, 9).ExtendedValue))
+                drGrp.Active = True
+                p_IBaseEntityAdo.Update(drGrp)
+                ' For Ledger Master, column 9 overrides the group taken from column 2.
+                drLed.GroupName = CStr(sheet.Rows(RowCounter - 1).Range(1, 9).ExtendedValue)
+                drLed.VchType = 3
+                drLed.BalanceType = CInt(sheet.Rows(RowCounter - 1).Range(1, 10).ExtendedValue)
+
+                'if not balancetype is set to 0 then cast the value of activecell as integer
+                If sheet.Rows(RowCounter - 1).Range(1, 10).ExtendedValue <> Nothing Then
+                    drLed.BalanceType = CInt(sheet.Rows(RowCounter - 1).Range(1, 10).ExtendedValue)
+                Else
+                    drLed.BalanceType = 0
+                End If
+
+                'if openingbalance is not nothing then add the activecell value(0) to it
+                If sheet.Rows(RowCounter - 1).Range(1, 11).ExtendedValue <> Nothing Then
+                    drLed.OpeningBalance = CDec(sheet.Rows(RowCounter - 1).Range(1, 11).ExtendedValue)
+                Else
+                    drLed.OpeningBalance = 0
+                End If
+                drLed.MajorOBEDate = Nothing
+
+                'if the opening date cell is not empty then fetch value from activecell nad feed it to drLed
+                If sheet.Rows(RowCounter - 1).Range(1, 12).ExtendedValue IsNot Nothing Then
+                    drLed.MajorOBEDate = CDate(sheet.Rows(RowCounter - 1).Range(1, 12).ExtendedValue)
+                Else
+                    drLed.MajorOBEDate = Nothing
+                End If
+            End If
+            drLed.Active = True
+            drLed.AddlDetails = Nothing
+            If sEntity = "Ledger Master" Then
+                ' Only Ledger Master draws an auto code number. Other ledger types leave CodeNo as
+                ' the new row has it.
+                drLed.CodeNo = TPSystem.GetAutoCodeNumber(TPCodeNoFamily.Ledger, TPSecurity.LoggedinUser)
+            End If
+            drLed.Tax_ID = "0"
+            drLed.CreatedOn = Date.Now
+            drLed.CreatedBy = TPSecurity.LoggedinUser
+            drLed.ModifiedOn = Date.Now
+            drLed.ModifiedBy = TPSecurity.LoggedinUser
+            PrepareAuthorise(drLed)
+
+            'merging drLed with objTpdsFs Dataset
+            objTpdsFs.Ledger.Merge(drLed.Table)
+            'covert back the activecell value of drLed to a new instance of drTemp
+            Dim drTemp As Data.LedgerRow = objTpdsFs.Ledger.Rows(0)
+
+            'send the value of drTemp datarow to importdatalegder function
+            If PopulateImportDataLedger(sheet, sEntity, drTemp, drLed) = False Then
+                MessageBox.Show("Import Failed. Please check the data in Excel!", "Inventory", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                ' Exit Function returns False, the Boolean default. The caller then shows its own
+                ' failure message after this one, and remaining rows are skipped.
+                Exit Function
+            End If
+            RowCounter = RowCounter + 1
+        End While
+        blnImported = True
+        Return blnImported
+    End Function
+
+#End Region
+End Class

@@ -1,0 +1,55 @@
+Imports BELMEVEL.Interface
+
+<Serializable()> _
+Public Class LedgerExciseOpeningBalanceDetailView
+    Inherits BaseChildView
+    Implements ILedgerExciseOpeningBalanceDetailView
+
+#Region "Constructors"
+
+    ''' <summary>
+    ''' The flag is not passed on, so this overload builds the same view as the single-argument
+    ''' one.
+    ''' </summary>
+    Public Sub New(ByVal owner As Ledger, ByVal bLoadAllData As Boolean)
+        MyBase.New(owner, Nothing, Nothing)
+    End Sub
+
+
+    Public Sub New(ByVal owner As Ledger)
+        MyBase.New(owner, Nothing, Nothing)
+    End Sub
+
+    ''' <summary>
+    ''' This view is created with no owning ledger.
+    ''' </summary>
+    Public Sub New()
+        MyBase.New(Nothing, Nothing, Nothing)
+    End Sub
+
+#End Region
+
+#Region "Public Overridable Function"
+    ''' <summary>
+    ''' Excise opening balance rows are linked to their ledger through the "LedgerID" field.
+    ''' </summary>
+    Public Overrides ReadOnly Property OwnerEntityFieldName() As String
+        Get
+            Return "LedgerID"
+        End Get
+    End Property
+
+    Protected Overrides Function GetEntityFromDataRow(ByVal row As System.Data.DataRow) As IBaseEntity
+    End Function
+
+    Public Overrides Sub Delete()
+    End Sub
+
+    Public Function GetTotalAllocatedAmount() As Decimal Implements ILedgerExciseOpeningBalanceDetailView.GetTotalAllocatedAmount
+
+    End Function
+
+
+#End Region
+
+End Class

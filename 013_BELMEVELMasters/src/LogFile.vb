@@ -1,0 +1,23 @@
+#Region "Imports"
+Imports System.IO
+Imports log4net
+#End Region
+Public Class LogFile
+    Private i As Integer
+    Private sLog As Microsoft.VisualBasic.Logging.FileLogTraceListener
+    Public Sub New()
+
+    End Sub
+    'add new function to LogFile class
+    Public Sub Add(ByVal name As String)
+        sLog.WriteLine(name)
+    End Sub
+    'defining another function to LogFile class
+    Public Function Length() As Integer
+        Dim sr As StreamReader
+        sr = File.OpenText(sLog.FullLogFileName)
+        ' Counts characters in the whole log file, not lines or entries.
+        i = sr.ReadToEnd.Length
+        Return i
+    End Function
+End Class

@@ -1,0 +1,473 @@
+''' <summary>
+''' Marked Serializable, so every field this class and its base hold must also be serializable, or
+''' binary serialization of a machine fails at run time.
+''' </summary>
+<Serializable()> _
+Public Class MachineDefinition
+    Inherits BaseMasterEntity
+    Implements IMachineDefinition
+
+#Region "Constructor"
+    Public Sub New(ByVal _view As MachineDefinitionView, ByVal row As System.Data.DataRow)
+        MyBase.New(_view)
+    End Sub
+    Public Sub New(ByVal _view As MachineDefinitionView)
+        MyBase.New(_view)
+    End Sub
+    Public Sub New()
+        MyBase.New(Nothing)
+    End Sub
+#End Region
+
+#Region "Properties"
+
+    ''' <summary>
+    ''' Overloads hides the base View by name and signature. Callers holding a MachineDefinition or
+    ''' IMachineDefinition get the machine view type, while a BaseMasterEntity reference still
+    ''' reaches the base property.
+    ''' </summary>
+    Public Overloads ReadOnly Property View() As IMachineDefinitionView Implements IMachineDefinition.View
+        Get
+            ' Returns the same stored view that GetView returns, typed for machine callers.
+            Return Me.m_view
+        End Get
+    End Property
+
+
+    Public Property Name As String Implements IMachineDefinition.Name
+        Get
+
+        End Get
+        Set(ByVal Value As String)
+
+        End Set
+    End Property
+    Public Property Description As String Implements IMachineDefinition.Description
+        Get
+
+        End Get
+        Set(ByVal Value As String)
+
+        End Set
+    End Property
+    Public Property Vendor As ILedger Implements IMachineDefinition.Vendor
+        Get
+
+        End Get
+        Set(ByVal Value As ILedger)
+
+        End Set
+    End Property
+    Public Property Warranty As IWarranty Implements IMachineDefinition.Warranty
+        Get
+
+        End Get
+        Set(ByVal Value As IWarranty)
+
+        End Set
+    End Property
+    Public Property Location() As IGodown Implements IMachineDefinition.Location
+        Get
+
+        End Get
+        Set(ByVal value As IGodown)
+
+        End Set
+    End Property
+    Public Property InstallationDate As Date Implements IMachineDefinition.InstallationDate
+        Get
+
+        End Get
+        Set(ByVal value As Date)
+
+        End Set
+    End Property
+    Public Property SerialNumber As String Implements IMachineDefinition.SerialNumber
+        Get
+
+        End Get
+        Set(ByVal value As String)
+
+        End Set
+    End Property
+    Public Property ModelYear As Integer Implements IMachineDefinition.ModelYear
+        Get
+
+        End Get
+        Set(ByVal value As Integer)
+
+        End Set
+    End Property
+    ''' <summary>
+    ''' Read-only through ITPPBase, so callers cannot assign it. The view's GetByRemoteID is the
+    ''' matching lookup by this value.
+    ''' </summary>
+    Public ReadOnly Property RemoteID() As String Implements ITPPBase.RemoteID
+        Get
+
+        End Get
+    End Property
+    ''' <summary>
+    ''' Private and not on IMachineDefinition, so code outside this class can neither read nor set
+    ''' it.
+    ''' </summary>
+    Private Property AlterID() As Integer
+        Get
+        End Get
+        Set(ByVal Value As Integer)
+
+        End Set
+    End Property
+
+#Region " Maintenance Operating Info "
+    ''' <summary>
+    ''' The operating, piece, fixed overhead and variable overhead costs each have their own
+    ''' effective date property, so one cost can change without moving the dates of the others.
+    ''' </summary>
+    Public Property MaintenanceProcedure As String Implements IMachineDefinition.MaintenanceProcedure
+        Get
+
+        End Get
+        Set(ByVal value As String)
+
+        End Set
+    End Property
+    Public Property MaintenanceOperatingCost As Decimal Implements IMachineDefinition.MaintenanceOperatingCost
+        Get
+
+        End Get
+        Set(ByVal value As Decimal)
+
+        End Set
+    End Property
+    ''' <summary>
+    ''' This uses the same eMaintenancePendingPeriod type as the pending period properties, so a
+    ''' current cost and its pending replacement are stated in one set of periods.
+    ''' </summary>
+    Public Property MaintenanceOperatingCostPer As eMaintenancePendingPeriod Implements IMachineDefinition.MaintenanceOperatingCostPer
+        Get
+
+        End Get
+        Set(ByVal value As eMaintenancePendingPeriod)
+
+        End Set
+    End Property
+    Public Property MaintenanceOperatingEffectiveDate As Date Implements IMachineDefinition.MaintenanceOperatingEffectiveDate
+        Get
+
+        End Get
+        Set(ByVal value As Date)
+
+        End Set
+    End Property
+    Public Property MaintenancePieceCost As Decimal Implements IMachineDefinition.MaintenancePieceCost
+        Get
+
+        End Get
+        Set(ByVal value As Decimal)
+
+        End Set
+    End Property
+    Public Property MaintenancePieceEffectiveDate As Date Implements IMachineDefinition.MaintenancePieceEffectiveDate
+        Get
+
+        End Get
+        Set(ByVal value As Date)
+
+        End Set
+    End Property
+    ''' <summary>
+    ''' The flag is separate from MaintenanceFixedOverheadValue, so changing the kind of overhead
+    ''' means setting both properties.
+    ''' </summary>
+    Public Property MaintenanceFixedOverheadIsAmount As Boolean Implements IMachineDefinition.MaintenanceFixedOverheadIsAmount
+        Get
+
+        End Get
+        Set(ByVal value As Boolean)
+
+        End Set
+    End Property
+    Public Property MaintenanceFixedOverheadValue As Decimal Implements IMachineDefinition.MaintenanceFixedOverheadValue
+        Get
+
+        End Get
+        Set(ByVal value As Decimal)
+
+        End Set
+    End Property
+    Public Property MaintenanceFixedOverheadPer As eMaintenancePendingPeriod Implements IMachineDefinition.MaintenanceFixedOverheadPer
+        Get
+
+        End Get
+        Set(ByVal value As eMaintenancePendingPeriod)
+
+        End Set
+    End Property
+    Public Property MaintenanceFixedOverheadEffectiveDate As Date Implements IMachineDefinition.MaintenanceFixedOverheadEffectiveDate
+        Get
+
+        End Get
+        Set(ByVal value As Date)
+
+        End Set
+    End Property
+    ''' <summary>
+    ''' The flag is separate from MaintenanceVariableOverheadValue, so changing the kind of overhead
+    ''' means setting both properties.
+    ''' </summary>
+    Public Property MaintenanceVariableOverheadIsAmount As Boolean Implements IMachineDefinition.MaintenanceVariableOverheadIsAmount
+        Get
+
+        End Get
+        Set(ByVal value As Boolean)
+
+        End Set
+    End Property
+    Public Property MaintenanceVariableOverheadValue As Decimal Implements IMachineDefinition.MaintenanceVariableOverheadValue
+        Get
+
+        End Get
+        Set(ByVal value As Decimal)
+
+        End Set
+    End Property
+    Public Property MaintenanceVariableOverheadPer As eMaintenancePendingPeriod Implements IMachineDefinition.MaintenanceVariableOverheadPer
+        Get
+
+        End Get
+        Set(ByVal value As eMaintenancePendingPeriod)
+
+        End Set
+    End Property
+    Public Property MaintenanceVariableOverheadEffectiveDate As Date Implements IMachineDefinition.MaintenanceVariableOverheadEffectiveDate
+        Get
+
+        End Get
+        Set(ByVal value As Date)
+
+        End Set
+    End Property
+
+#End Region
+
+#Region " Pending Maintenance Operating Info "
+
+    ''' <summary>
+    ''' Each Pending property mirrors a Maintenance property of the same suffix, with its own value,
+    ''' period and effective date. A machine therefore holds its current and pending cost sets side
+    ''' by side.
+    ''' </summary>
+    Public Property PendingOperatingCost As Decimal Implements IMachineDefinition.PendingOperatingCost
+        Get
+
+        End Get
+        Set(ByVal value As Decimal)
+
+        End Set
+    End Property
+    Public Property PendingOperatingCostPer As eMaintenancePendingPeriod Implements IMachineDefinition.PendingOperatingCostPer
+        Get
+
+        End Get
+        Set(ByVal value As eMaintenancePendingPeriod)
+
+        End Set
+    End Property
+    Public Property PendingOperatingEffectiveDate As Date Implements IMachineDefinition.PendingOperatingEffectiveDate
+        Get
+
+        End Get
+        Set(ByVal value As Date)
+        End Set
+    End Property
+    Public Property PendingPieceCost As Decimal Implements IMachineDefinition.PendingPieceCost
+        Get
+
+        End Get
+        Set(ByVal value As Decimal)
+
+        End Set
+    End Property
+    Public Property PendingPieceEffectiveDate As Date Implements IMachineDefinition.PendingPieceEffectiveDate
+        Get
+
+        End Get
+        Set(ByVal value As Date)
+
+        End Set
+    End Property
+    Public Property PendingFixedOverheadIsAmount As Boolean Implements IMachineDefinition.PendingFixedOverheadIsAmount
+        Get
+
+        End Get
+        Set(ByVal value As Boolean)
+
+        End Set
+    End Property
+    Public Property PendingFixedOverheadValue As Decimal Implements IMachineDefinition.PendingFixedOverheadValue
+        Get
+
+        End Get
+        Set(ByVal value As Decimal)
+
+        End Set
+    End Property
+    Public Property PendingFixedOverheadPer As eMaintenancePendingPeriod Implements IMachineDefinition.PendingFixedOverheadPer
+        Get
+
+        End Get
+        Set(ByVal value As eMaintenancePendingPeriod)
+
+        End Set
+    End Property
+    Public Property PendingFixedOverheadEffectiveDate As Date Implements IMachineDefinition.PendingFixedOverheadEffectiveDate
+        Get
+
+        End Get
+        Set(ByVal value As Date)
+
+        End Set
+    End Property
+    Public Property PendingVariableOverheadIsAmount As Boolean Implements IMachineDefinition.PendingVariableOverheadIsAmount
+        Get
+
+        End Get
+        Set(ByVal value As Boolean)
+
+        End Set
+    End Property
+    Public Property PendingVariableOverheadValue As Decimal Implements IMachineDefinition.PendingVariableOverheadValue
+        Get
+
+        End Get
+        Set(ByVal value As Decimal)
+
+        End Set
+    End Property
+    Public Property PendingVariableOverheadPer As eMaintenancePendingPeriod Implements IMachineDefinition.PendingVariableOverheadPer
+        Get
+
+        End Get
+        Set(ByVal value As eMaintenancePendingPeriod)
+
+        End Set
+    End Property
+    Public Property PendingVariableOverheadEffectiveDate As Date Implements IMachineDefinition.PendingVariableOverheadEffectiveDate
+        Get
+
+        End Get
+        Set(ByVal value As Date)
+
+        End Set
+    End Property
+
+#End Region
+
+#End Region
+
+#Region "Methods"
+
+    Public Overrides Sub Delete()
+
+
+    End Sub
+    Public Overrides Function IsValid() As Boolean
+
+    End Function
+    Public Overrides Sub Save()
+
+    End Sub
+    Public Sub SaveAs(ByVal newName As String)
+
+    End Sub
+    Private Sub HasPermissionToSave()
+
+    End Sub
+    Private Sub HasPermissionToDelete()
+
+    End Sub
+
+    Public Overrides Function GetXML() As String
+
+
+    End Function
+    Public Overrides Function LoadXML(ByVal xml As String) As Boolean
+
+    End Function
+
+    Private Function InternalIsValid() As Boolean
+
+    End Function
+
+    Private Function InternalSave() As Boolean
+
+    End Function
+    Private Function GetDateStringForSQL(ByVal dt As Date) As String
+
+    End Function
+
+    ''' <summary>
+    ''' Returns the same m_view as View, so base class operations and typed callers work against one
+    ''' view.
+    ''' </summary>
+    Protected Overrides Function GetView() As IBaseView
+        Return m_view
+    End Function
+
+#End Region
+
+End Class
+
+''' <summary>
+''' Serializable like the entity, so fields held here and in BaseMasterView must be serializable
+''' too.
+''' </summary>
+<Serializable()> _
+Public Class MachineDefinitionView
+    Inherits BaseMasterView
+    Implements IMachineDefinitionView
+
+
+#Region "Constructor"
+
+    Public Sub New(ByVal bLoadAllData As Boolean)
+        MyBase.New(Nothing, Nothing)
+    End Sub
+    Public Sub New()
+        MyBase.New(Nothing, Nothing)
+    End Sub
+    Public Sub New(ByVal sFilter As String)
+        MyBase.New(Nothing, Nothing)
+    End Sub
+
+#End Region
+
+#Region "Methods"
+    ''' <summary>
+    ''' Returns the interface rather than MachineDefinition, so callers depend only on
+    ''' IMachineDefinition members.
+    ''' </summary>
+    Public Function CreateMachineDefinition() As IMachineDefinition Implements IMachineDefinitionView.CreateMachineDefinition
+
+    End Function
+    ''' <summary>
+    ''' Typed as IBaseEntity to match the base signature. Cast the result to IMachineDefinition to
+    ''' reach machine members.
+    ''' </summary>
+    Public Overrides Function GetByPrimaryKey(ByVal id As Integer) As IBaseEntity Implements IMachineDefinitionView.GetByPrimaryKey
+
+    End Function
+    Public Overrides Function GetByRemoteID(ByVal remoteID As String) As IBaseEntity Implements IMachineDefinitionView.GetByRemoteID
+
+    End Function
+    Protected Overrides Function GetEntityFromDataRow(ByVal row As System.Data.DataRow) As IBaseEntity
+
+    End Function
+    Public Function GetXML() As String Implements IMachineDefinitionView.GetXML
+
+    End Function
+
+#End Region
+
+End Class

@@ -1,0 +1,154 @@
+Imports BELMEVEL.Interfaces
+Imports System.Xml
+
+''' <summary>
+''' Manufacturer master record with a Name and Description.
+''' </summary>
+<Serializable()> _
+Public Class Manufacturer
+    Inherits BaseMasterEntity
+    Implements IManufacturer
+
+#Region " Constructors "
+
+    Public Sub New(ByVal _view As ManufacturerView, ByVal row As DataRow)
+
+        MyBase.New(_view)
+
+    End Sub
+
+    Public Sub New(ByVal _view As ManufacturerView)
+
+        MyBase.New(_view)
+
+    End Sub
+    Public Sub New()
+
+        MyBase.New(Nothing)
+
+    End Sub
+
+#End Region
+
+#Region " Public Properties "
+
+    Public ReadOnly Property View() As IManufacturerView Implements IManufacturer.View
+        Get
+            Return Nothing
+
+        End Get
+    End Property
+
+    Public ReadOnly Property RemoteID() As String Implements IBaseEntity.RemoteID
+        Get
+
+
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Private and not part of IManufacturer, so only this class reads or writes it.
+    ''' </summary>
+    Private Property AlterID() As Integer
+        Get
+
+        End Get
+        Set(ByVal Value As Integer)
+
+        End Set
+    End Property
+
+    Public Property Name() As String Implements IManufacturer.Name
+        Get
+
+        End Get
+        Set(ByVal Value As String)
+
+        End Set
+    End Property
+
+    Public Property Description() As String Implements IManufacturer.Description
+        Get
+
+        End Get
+        Set(ByVal Value As String)
+
+        End Set
+    End Property
+
+#End Region
+
+#Region " Public Methods "
+
+
+    Public Overrides Sub Delete() Implements IBaseEntity.Delete
+        ' The permission check runs first. Because it is a Sub, it can refuse only by throwing,
+        ' which stops the delete.
+        HasPermissionToDelete()
+    End Sub
+
+    Public Overrides Function IsValid() As Boolean Implements IBaseEntity.IsValid
+
+        Return InternalIsValid()
+
+    End Function
+
+    ''' <summary>
+    ''' Save only calls InternalSave, whose Boolean result is not returned to the caller.
+    ''' </summary>
+    Public Overrides Sub Save() Implements IBaseEntity.Save
+
+        InternalSave()
+
+    End Sub
+
+    Public Sub SaveAs(ByVal newName As String)
+
+
+    End Sub
+
+#End Region
+
+#Region " Private Methods "
+
+    Private Sub HasPermissionToSave()
+
+
+    End Sub
+    Private Sub HasPermissionToDelete()
+
+
+    End Sub
+
+
+    Public Overrides Function GetXML() As String
+
+
+    End Function
+    Public Overrides Function LoadXML(ByVal xml As String) As Boolean
+
+    End Function
+
+
+    Private Function InternalIsValid() As Boolean
+
+
+    End Function
+
+    Private Function InternalSave() As Boolean
+
+
+    End Function
+
+    Protected Overrides Function GetView() As IBaseView
+
+
+    End Function
+
+
+
+#End Region
+
+
+
+End Class

@@ -1,0 +1,35 @@
+Imports System.Threading
+
+Friend Class ProgressWindowNew
+    Private Shared MySplashForm As DlgProgressNew
+    Private Shared MySplashThread As Thread
+
+    Public Shared Sub ShowThread()
+        Application.DoEvents()
+        MySplashThread = New Thread(AddressOf Show)
+        MySplashThread.Start()
+    End Sub
+
+    Public Shared Sub Show()
+        MySplashForm = New DlgProgressNew()
+
+        MySplashForm.ShowDialog()
+        Application.DoEvents()
+    End Sub
+
+    Public Shared Sub MoveProgressBar(ByVal Title As String, ByVal ct As CTimer)
+        If MySplashForm.prgStatus.Value1 = MySplashForm.prgStatus.Maximum Then MySplashForm.prgStatus.Value1 = 0 Else MySplashForm.prgStatus.PerformStep()
+        MySplashForm.lblMsg.Text = Title
+        MySplashForm.lblElapsed.Text = ct.Elapsed
+
+    End Sub
+    Public Shared Sub MoveProgressBar(ByVal Title As String)
+        If MySplashForm.prgStatus.Value1 = MySplashForm.prgStatus.Maximum Then MySplashForm.prgStatus.Value1 = 0 Else MySplashForm.prgStatus.PerformStep()
+        MySplashForm.lblMsg.Text = Title
+    End Sub
+
+    Public Shared Sub Close()
+        MySplashForm.Close()
+    End Sub
+
+End Class

@@ -1,0 +1,197 @@
+#Region "Imports"
+
+Imports System.Data.OleDb
+Imports BELMEVEL.Common
+Imports BELMEVEL.Reports
+Imports BELMEVEL.Transactions
+Imports TPPIAPI.BusinessLogic.Masters
+Imports BELMEVEL.DAL.Masters
+#End Region
+
+#Region "Prefix Suffix View"
+<Serializable()> _
+Public Class VoucherSuffixView
+    Inherits BaseChildView
+    Implements IVoucherSuffixView
+
+#Region "Variables"
+
+#End Region
+
+#Region "Constructor"
+    Public Sub New(ByVal owner As VoucherTypes, ByVal bLoadAllData As Boolean)
+        MyBase.New(owner, Nothing, Nothing)
+    End Sub
+    Public Sub New(ByVal owner As VoucherTypes)
+        MyBase.New(owner, Nothing, Nothing)
+    End Sub
+    Public Sub New()
+        MyBase.New(Nothing, Nothing, Nothing)
+    End Sub
+#End Region
+
+#Region "Properties"
+
+    ''' <summary>
+    ''' Suffix rows are tied to their voucher type through the voucher type id column.
+    ''' </summary>
+    Public Overrides ReadOnly Property OwnerEntityFieldName() As String
+        Get
+            Return MyDocTypeTableDef.cVoucherTypeId.Name
+        End Get
+    End Property
+#End Region
+
+#Region "Methods Overridden"
+    Protected Overrides Function GetEntityFromDataRow(ByVal row As DataRow) As IBaseEntity
+        Dim entity As New VoucherSuffix(Me, row)
+        Return CType(entity, IBaseEntity)
+    End Function
+#End Region
+
+#Region "Methods Specific"
+
+    ''' <summary>
+    ''' There is no query of its own here, so rows come from the base view's query.
+    ''' </summary>
+    Protected Overloads Overrides Function GetViewQuery() As String
+        Return MyBase.GetViewQuery
+    End Function
+#End Region
+End Class
+#End Region
+
+#Region "Prefix Suffix Entity"
+
+<Serializable()> _
+Public Class VoucherSuffix
+    Inherits BaseChildEntity
+    Implements IVoucherSuffix
+
+#Region "Variables"
+
+    Dim m_039Particulars As String
+    Dim m_dtRestartFrom As Date
+
+#End Region
+
+#Region "Constructor"
+
+    Public Sub New(ByVal _view As VoucherSuffixView, ByVal row As DataRow)
+        MyBase.New(_view)
+
+        ' A NULL particulars column comes back as an empty string, never Nothing.
+        m_039Particulars = row(MyDocTypeTableDef.c039Particulars.Name).ToString
+        ' CDate parses the column's text in the current culture, so a NULL restart date
+        ' becomes an empty string and throws here. Every loaded row must carry a restart date.
+        m_dtRestartFrom = CDate(row(MyDocTypeTableDef.cRestartDateTime.Name).ToString)
+
+        ' Deleting goes through the generic procedure, keyed by both the row Id and its GUID.
+        Call SetDeleteSP("Trn_Generic_Delete")
+        Call AddParameterToDeleteSP(MyDocTypeTableDef.cId.Name)
+        Call AddParameterToDeleteSP(MyDocTypeTableDef.cGUID.Name, DbType.Guid)
+    End Sub
+
+    Public Sub New(ByVal _view As VoucherSuffixView)
+        MyBase.New(_view)
+
+    End Sub
+
+#End Region
+
+#Region "Properties"
+    Public ReadOnly Property View() As IVoucherSuffixView Implements IVoucherSuffix.View
+        Get
+            ' The entity is built with a VoucherSuffixView, which is why the stored view can
+            ' be cast to this interface.
+            Return CType(m_view, IVoucherSuffixView)
+        End Get
+    End Property
+
+    Public Property Particulars() As String Implements IVoucherSuffix.Particulars
+        Get
+            Return m_039Particulars
+        End Get
+        Set(ByVal Value As String)
+            m_039Particulars = Value
+        End Set
+    End Property
+
+    Public Property RestartFrom() As Date Implements IVoucherSuffix.RestartFrom
+        Get
+            Return m_dtRestartFrom
+        End Get
+        Set(ByVal Value As Date)
+            m_dtRestartFrom = Value
+        End Set
+    End Property
+
+#End Region
+
+#Region "Methods Overridden"
+    ''' <summary>
+    ''' The incoming Id is handed on as the owner id.
+    ''' </summary>
+    Public Overrides Sub Save(ByVal Id As Integer)
+        Call Me.InternalSave(Id)
+    End Sub
+
+    Public Overrides Function IsValid() As Boolean
+        Return Me.InternalIsValid()
+    End Function
+
+#End Region
+
+#Region "Methods Specific"
+    Public Function Contains(ByVal RestartDate As Date) As Boolean Implements IVoucherSuffix.Contains
+    End Function
+
+#Region "Private"
+
+    Private Function InternalSave(ByVal OwnerID As Integer) As Boolean
+        ' Any status other than updated, including a new entry, takes the insert procedure.
+        Dim sp As String = cSpInsertVoucherTypeSuffix
+        If (m_entityStatus = EntityStatus.enUpdated) Then
+            sp = cSpUpdateVoucherTypeSuffix
+        End If
+
+        Call SetSaveSP(sp)
+        Call AddParameterToSaveSP(cId, DbType.Int32)
+        Call AddParameterToSaveSP(MyDocTypeTableDef.cVoucherTypeId.Name, DbType.Int32)
+        Call AddParameterToSaveSP(cGuid, DbType.Guid)
+        Call AddParameterToSaveSP(cCommand, DbType.String)
+
+        Call AddParameterToSaveSP(c039Particulars, DbType.String)
+        Call AddParameterToSaveSP(cRestartDateTime, DbType.DateTime)
+
+        Call AddParameterToSaveSP(MyDocTypeTableDef.cCreatedBy.Name, DbType.Int32)
+        Call AddParameterToSaveSP(MyDocTypeTableDef.cCreatedDt.Name, DbType.DateTime)
+        Call AddParameterToSaveSP(MyDocTypeTableDef.cModifiedBy.Name, DbType.Int32)
+        Call AddParameterToSaveSP(MyDocTypeTableDef.cLastModifiedDt.Name, DbType.DateTime)
+
+        ' This only names the procedure and its parameters, so it always returns True.
+        Return True
+    End Function
+
+    Private Function InternalIsValid() As Boolean
+
+    End Function
+
+#End Region
+
+#End Region
+
+#Region "Methods Overridden"
+
+    Protected Overrides Function GetView() As TPPIAPI.BusinessLogicInterface.IBaseView
+        Return Me.View
+    End Function
+
+    Public Overrides Function GetXML() As String
+
+    End Function
+
+#End Region
+
+End Class
+#End Region

@@ -1,0 +1,284 @@
+Option Strict Off
+Option Explicit On
+Imports TPPIAPI
+Imports System.Data.SqlClient
+Imports Common.Utility
+
+Public Class frmCurrency
+    Inherits MasterBaseNew
+    Implements IDataEntry 'This interface has function signatures that have to implemented
+    Implements IWindowID 'this interface returns the window ID for each class
+    Implements IMultiUserSecurity
+
+#Region " Constants "
+
+    ''' <summary>
+    ''' EROW takes rows 1 and 2, so 3 is the first row after them. Keep this one past EROW.Title if
+    ''' header rows change.
+    ''' </summary>
+    Private Const iStartRow As Integer = 3
+    ''' <summary>
+    ''' Members count up from Extra, so Extra is 1, Date 2, LastVoucherRate 3 and Rate 4. Inserting
+    ''' a member shifts every column after it.
+    ''' </summary>
+    Private Enum ECOL
+        Extra = 1
+        [Date]
+        LastVoucherRate
+        Rate
+    End Enum
+    ''' <summary>
+    ''' Title is 2, one after Header.
+    ''' </summary>
+    Private Enum EROW
+        Header = 1
+        Title
+    End Enum
+    ''' <summary>
+    ''' Numbering here differs from ECOL: Date is 3 here but 2 in ECOL. Rate is 4 in both. The two
+    ''' enums can't be swapped between the standard grid and the selling or buying grids.
+    ''' </summary>
+    Private Enum ESTDCOL
+        [Date] = 3
+        Rate
+    End Enum
+#End Region
+
+#Region " Constructors "
+    Public sWID As String
+    Private entityCurrency As ICurrency
+    Private NotValid As Boolean
+
+    Public Sub New(ByVal ssWID As String)
+    End Sub
+
+    Private Sub frmCurrencyMaster_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    End Sub
+
+#End Region
+
+
+#Region " GridInit and other functions "
+
+    ''' <summary>
+    ''' GrdName is ByRef, so assigning a new grid to it would replace the caller's variable,
+    ''' including a WithEvents field, not just this local reference.
+    ''' </summary>
+    Private Sub IntializeGrid(ByRef GrdName As GridExtensions.DataEntryGrid)
+    End Sub
+
+    Private Sub IntializeStdRateGrid()
+    End Sub
+
+    Private Sub Style_AddNewRow(ByVal dRow As Integer, ByVal GrdName As GridExtensions.DataEntryGrid)
+    End Sub
+
+    Private Function IsPercent(ByVal value As String) As Boolean
+    End Function
+
+    Private Sub Style_AddNewStdRow(ByVal dRow As Integer)
+    End Sub
+
+    Private Function Check_Duplicates_BeforeSave(ByVal bFromAbbr As Boolean) As Boolean
+    End Function
+
+#End Region
+
+#Region " Show and Hide Controls "
+
+    ''' <summary>
+    ''' A call with no argument behaves as if hasDecimalSymbol were True.
+    ''' </summary>
+    Private Sub ShowHideControls(Optional ByVal hasDecimalSymbol As Boolean = True)
+	End Sub
+#End Region
+
+#Region " Validate and Leave Controls section "
+
+    Private Sub txtCurrencySymbol_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+	End Sub
+
+    Private Sub txtCurrencySymbol_ProcessTabKey(ByVal forward As Boolean)
+    End Sub
+
+    Private Sub txtCurrencySymbol_Validating(ByVal eventSender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+	End Sub
+
+    Private Sub txtFormalName_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+	End Sub
+
+    Private Sub txtFormalName_ProcessTabKey(ByVal forward As Boolean)
+	End Sub
+
+    Private Sub txtFormalName_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+	End Sub
+
+    Private Sub txtDecimalPlaces_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+	End Sub
+
+    Private Sub txtDecimalPlaces_ProcessTabKey(ByVal forward As Boolean)
+	End Sub
+
+    Private Sub txtDecimalPlaces_Validating(ByVal eventSender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+
+    Private Sub txtDecimalSymbol_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs)
+	End Sub
+
+    Private Sub ChkHasSpace_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+	End Sub
+
+    Private Sub ChkInMillions_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+	End Sub
+
+    Private Sub ChkIsSuffix_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+	End Sub
+
+    Private Sub ChkIsSuffix_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+	End Sub
+#End Region
+
+#Region " IDataEntry Implementations "
+
+    Private Sub CancelEntry() Implements IDataEntry.CancelEntry
+    End Sub
+
+    Public Sub CreateNew() Implements IDataEntry.CreateNew
+    End Sub
+
+    Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
+    End Sub
+
+    Private Sub PrintDirect() Implements IDataEntry.PrintDirect
+    End Sub
+
+    Private Sub PrintPreview() Implements IDataEntry.PrintPreview
+    End Sub
+
+    Private Sub FeaturesChanged() Implements ITrackFeatures.FeaturesChanged
+    End Sub
+
+    Private Sub SynchronizeData() Implements IDataEntry.SynchronizeData
+    End Sub
+
+    Private Function InternalSave() As Boolean
+    End Function
+
+	Private Function InternalSaveAs(ByVal newSymbol As String, ByVal newFormalName As String) As Boolean
+	End Function
+
+    Public Function Save() As Boolean Implements IDataEntry.Save
+    End Function
+
+    Public Function SaveAs() As Boolean Implements IDataEntry.SaveAs
+    End Function
+
+    Private Function CheckVoucherEntry() As Boolean
+    End Function
+
+#End Region
+
+#Region "Voucher Entry Functions"
+
+    Private Sub DisplayControls()
+    End Sub
+
+#End Region
+
+#Region " Underview Combo Functions "
+
+    Private Sub FillUnderviewComboWithView()
+    End Sub
+
+    Private Sub FillUnderviewCombo()
+    End Sub
+
+    ''' <summary>
+    ''' This replaces the base form's handler for cmbUnderView. The base version runs only if it is
+    ''' called from here.
+    ''' </summary>
+    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    End Sub
+#End Region
+
+
+#Region " Exchange Rates Functions "
+    Private Sub FillExchangeRateGrids()
+    End Sub
+
+    ''' <summary>
+    ''' rowIndex and colIndex are ByRef, so any change made here is seen by the cell validation
+    ''' handler that passes them in.
+    ''' </summary>
+    Private Function ValidateStdRateGrid(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String) As Boolean
+    End Function
+
+    Private Function ValidateGridsX(ByVal g As GridExtensions.DataEntryGrid, ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String) As Boolean
+    End Function
+
+    <Obsolete()> _
+    Private Function ValidateStdRateGridOLD(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String) As Boolean
+    End Function
+
+    <Obsolete()> _
+    Private Function ValidateGridsXOLD(ByVal g As GridExtensions.DataEntryGrid, ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String) As Boolean
+    End Function
+
+    Private Sub grdExchangeRate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    End Sub
+
+    ''' <summary>
+    ''' Cancel is ByRef, so a value set here goes back to the grid that raised the validation. The
+    ''' same holds for the ByRef row and column indexes.
+    ''' </summary>
+    Private Sub grdSellingRate_ValidateCell(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean)
+    End Sub
+
+    Private Sub grdStdRate_ValidateCell(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean)
+    End Sub
+
+    Private Sub grdBuyingRate_ValidateCell(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean)
+    End Sub
+
+    Private Sub MapExchangeRatesOld()
+    End Sub
+
+    Private Sub MapExchangeRates()
+    End Sub
+
+#End Region
+
+#Region " Assign values to list box "
+    Private Function CheckIntegrityOfCurrency(ByVal CurrencyID As Integer) As Boolean
+    End Function
+
+    Private Sub ToggleCreateMode(ByVal bCreate As Boolean)
+    End Sub
+
+    Private Function CheckCurrencyAlreadyInUse(ByVal CurrencyID As Integer) As Boolean
+    End Function
+
+    Public Sub NotifyInGrid(ByVal title As String, ByVal message As String, ByVal rowIndex As Integer, ByVal colIndex As Integer, ByRef grd As GridExtensions.DataEntryGrid)
+    End Sub
+
+    ''' <summary>
+    ''' Without the last two arguments this shows the Warning icon with a timeout of 3000.
+    ''' </summary>
+    Protected Sub NotifyInGrid(ByVal title As String, ByVal message As String, ByVal pt As System.Drawing.Point, ByRef grd As GridExtensions.DataEntryGrid, Optional ByVal ico As BalloonCS.BalloonIcon = BalloonCS.BalloonIcon.Warning, Optional ByVal timeout As Integer = 3000)
+    End Sub
+
+    Protected Overrides Sub ShowSearchMaster()
+    End Sub
+
+    Public Function GetWindowID() As String Implements TPPIAPI.IWindowID.GetWindowID
+    End Function
+
+#End Region
+
+    Public Function GetMultiUserSecurityID() As MultiUserSecurity Implements IMultiUserSecurity.GetMultiUserSecurityID
+        ' The MultiUserSecurity qualifier makes this that type's member, not the entityCurrency
+        ' field declared above; removing it would change which one is returned.
+        Return MultiUserSecurity.entityCurrency
+    End Function
+
+End Class

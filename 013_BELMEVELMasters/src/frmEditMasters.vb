@@ -1,0 +1,84 @@
+Imports DevExpress.XtraGrid.Views.Base
+Imports BELMEVEL.Utility
+Imports DevExpress.XtraGrid.Views.Grid
+
+<ColorScheme(ENUM_COLORSCHEME.Masters)> _
+Public Class frmEditMasters
+    Implements ITrackFeatures, IWindowID
+
+    ''' <summary>
+    ''' Typed as IEditMasters, so any of the Edit* master classes can be held here.
+    ''' </summary>
+    Private eMstr As IEditMasters
+
+    ''' <summary>
+    ''' The master that can be edited in this form
+    ''' </summary>
+    Private Enum eMasters
+        ''' <summary>
+        ''' The only member, so its value is 0.
+        ''' </summary>
+        StockItem
+
+    End Enum
+
+    Private Sub frmEditMasters_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+    End Sub
+
+    Private Sub barSave_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barSave.ItemClick
+
+    End Sub
+
+    Private Sub barDelete_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barDelete.ItemClick
+
+
+    End Sub
+
+    Private Sub barClose_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barClose.ItemClick
+
+    End Sub
+
+    ''' <summary>
+    ''' There is no Handles clause, so this runs only if attached with AddHandler.
+    ''' </summary>
+    Private Sub cmbMasters_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+
+    End Sub
+
+    ''' <summary>
+    ''' The grid raises this for every painted cell, so slow work here slows scrolling.
+    ''' </summary>
+    Private Sub GridView1_CustomDrawCell(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.RowCellCustomDrawEventArgs) Handles GridView1.CustomDrawCell
+
+    End Sub
+
+    ''' <summary>
+    ''' There is no Handles clause, so this runs only if attached with AddHandler.
+    ''' </summary>
+    Private Sub GridView1_CustomRowCellEditForEditing(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Grid.CustomRowCellEditEventArgs)
+
+    End Sub
+
+
+    ''' <summary>
+    ''' Interface features on master changed
+    ''' </summary>
+    Public Sub FeaturesChanged() Implements ITrackFeatures.FeaturesChanged
+    End Sub
+
+    Private Sub FormatGridColumns()
+    End Sub
+
+    Private Sub UpdateDataSource()
+
+
+    End Sub
+#Region "Interface Implementation"
+    Public Function GetWindowID() As String Implements IWindowID.GetWindowID
+    End Function
+
+#End Region
+
+End Class

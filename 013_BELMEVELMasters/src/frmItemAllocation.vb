@@ -1,0 +1,767 @@
+Imports BELMEVEL.Common
+Imports BELMEVEL.Common.Trace
+Imports Syncfusion.Windows.Forms.Grid
+Imports TPPIAPI
+Partial Public Class frmItemAllocation
+    Private sBaseUnit As String
+    Public lbl_ActualQuantity As System.Windows.Forms.Label
+    Public lbl_Amount As System.Windows.Forms.Label
+    Public isFromRate As Boolean
+    Public WithEvents grd As GridExtensions.DataEntryGrid
+    Public IsAddMode As Boolean
+    Public IsInDefaultMode As Boolean
+    Public dtUnits As System.Data.DataTable
+    Public Quantity As Decimal
+    Public ExpiryDate As Boolean, MfgDate As Boolean, HasBatch As Boolean
+    Public Unit As String
+    Public cTotalAmount As Decimal
+    Public cTotalActualQty As Decimal
+    Public Rate As Decimal
+    Private dtGodown As DataTable
+    Public DistinctUnits As frmStkItem.DistinctUnits
+    Public StockItem As IStockItem
+    Private HasGodown As Boolean
+    Private gId As Integer
+    ''' <summary>
+    ''' Row index constant for this grid; frmStandardRate uses 3 for its own grids.
+    ''' </summary>
+    Private Const iStartRow As Integer = 4
+    Private BaseUnitDecimalPlaces As Integer
+    ''' <summary>
+    ''' Column indexes into grd. Literal column numbers used elsewhere in this form match these
+    ''' values, so 2 is Extra and 3 is Godown.
+    ''' </summary>
+    Private Enum ITEM_ECOL
+        Extra = 2
+        Godown = 3
+        ManufactureDate = 4
+        ExpiryDate = 5
+        ActualQty = 6
+        BilledQty = 7
+        Rate = 8
+        Per = 9
+        Discount = 10
+        Amount = 11
+    End Enum
+
+#Region "DataStructure"
+''' <summary>
+''' Flag set describing which allocation features an item uses. Every field defaults to False.
+''' </summary>
+<Serializable()> Friend Structure StockItemParameters
+    Dim HasUnits As Boolean
+    Dim HasBatchDetails As Boolean
+    Dim HasMfgDate As Boolean
+    Dim HasExpiry_Date As Boolean
+    Dim HasAdditionalUnit As Boolean
+End Structure
+
+#End Region
+'---------------------------------
+#Region "Constructor"
+    Public Sub New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+    End Sub
+#End Region
+'----------------------------------
+#Region "Form Events"
+    ''' <summary>
+    ''' Hides the form first. TAB is cleared after the Try, so it is reset even if setting
+    ''' eventCancel or SuppressEscape throws.
+    ''' </summary>
+    Private Sub frmItemAllocationNEW_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        Me.Hide()
+        Try
+
+            Me.eventCancel = True
+            Me.SuppressEscape = True
+
+        Catch ex As Exception
+            log.Error(ex)
+        End Try
+        'For safer side
+        Me.TAB = False
+    End Sub
+    Private Sub frmItemAllocationNEW_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+
+    End Sub
+    '---------------------------------------------------------------------
+    ''' <summary>
+    ''' Processes occurance of Accept by Master framework
+    ''' </summary>
+    ''' <param name="sender"></param>
+    ''' <param name="e"></param>
+    ''' <remarks></remarks>
+    ''' -----------------------------------------------------------------
+    Private Sub frmItemAllocationNEW_Accept(ByVal sender As Object, ByRef e As System.ComponentModel.CancelEventArgs)
+        Try
+            ' AcceptScreen may set e.Cancel. The copies into columns 2 (Extra) and 3 (Godown) run
+            ' only when the accept still stands.
+            AcceptScreen(e)
+            If Not e.Cancel Then
+                CopyToOtherRowsAllocationAttribute(grd, 2)
+                CopyToOtherRowsAllocationAttributeScheme(grd, 3)
+            End If
+        Catch ex As Exception
+            log.Error(ex)
+        End Try
+
+    End Sub
+
+    Private Sub grd_ValidateCell(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean)
+        Try
+            ' ValidateGridDetailsRow returns True when the row is valid, so its negation is what
+            ' cancels the cell edit.
+            Cancel = Not ValidateGridDetailsRow(rowIndex, colIndex, value, ID)
+        Catch ex As Exception
+            log.Error(ex)
+        End Try
+
+    End Sub
+
+    Private Sub grd_ValidateCellOnLostFocus(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer)
+        Try
+            ' The value is empty and ID is -1, and the result is discarded, so leaving a cell
+            ' never holds the focus.
+            ValidateGridDetailsRow(rowIndex, colIndex, "", -1)
+        Catch ex As Exception
+            log.Error(ex)
+        End Try
+
+    End Sub
+
+    Private Sub grd_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grd.KeyDown
+        Try
+
+            ' Tab and Escape are handled here only while TAB is set. The cell-level handler below
+            ' skips all keys in that state.
+            If TAB Then
+
+                ' With no row selected before the Tab selection, the key is left to the grid.
+                If DataGridHelper.NoSelectedRowBeforeTabKeySelection(grd) Then
+                    Exit Sub
+                End If
+
+                Select Case e.KeyCode
+
+                    Case Keys.Tab
+                        ' TAB is cleared first, so later key presses fall through until TAB is set
+                        ' again. Handled stops the grid's own Tab move.
+                        TAB = False
+
+                        e.Handled = True
+
+                        ValidateXML()
+                    Case Keys.Escape
+                        TAB = False
+
+                        e.Handled = True
+                        RollBack()
+                End Select
+            End If
+
+        Catch ex As Exception
+            log.Error(ex)
+        End Try
+
+
+    End Sub
+
+    Private Sub grd_CurrentCellAltKeyDown(ByVal sender As Object, ByVal keyCode As System.Windows.Forms.Keys) Handles grd.CurrentCellAltKeyDown
+        Try
+            ' Only Alt+Up and Alt+Down validate the current row. The result only ends this handler
+            ' early.
+            Dim bDummy As Boolean
+            Dim rowIndex As Integer = Me.grd.CurrentCell.RowIndex
+            Dim colIndex As Integer = Me.grd.CurrentCell.ColIndex
+            Select Case keyCode
+                Case Keys.Down, Keys.Up
+                    bDummy = ValidateGridDetailsRow(rowIndex, colIndex, "", -1)
+                    If bDummy = False Then
+                        Exit Sub
+                    End If
+            End Select
+        Catch ex As Exception
+            log.Error(ex)
+        End Try
+    End Sub
+    Private Sub grd_CurrentCellKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grd.CurrentCellKeyDown
+        Try
+
+            ' While TAB is set, grd_KeyDown owns the keys.
+            If TAB = True Then
+                Exit Sub
+            End If
+
+            Dim rowIndex As Integer = Me.grd.CurrentCell.RowIndex
+            Dim colIndex As Integer = Me.grd.CurrentCell.ColIndex
+            ' Starts True. If grd_ValidateCell throws before assigning it, Cancel stays True and
+            ' the Enter key is swallowed.
+            Dim Cancel As Boolean = True
+            '////////////////////////////
+            'This is required to find the vertical scroll bar thumb
+            Dim scrd() As Control = grd.Controls.Find("GridVertScrollBar", True)
+            Dim scrv As ScrollBar
+            '////////////////////////////
+            Select Case e.KeyCode
+                Case Keys.Enter
+                    ' The -1 passed for bIsMouseClick converts to True.
+                    grd_ValidateCell(rowIndex, colIndex, "", -1, Cancel, -1)
+                    ' A failed validation marks the key handled, so Enter does not move the
+                    ' current cell.
+                    If Cancel And e.Handled = False Then
+                        e.Handled = True
+                        Exit Sub
+                    End If
+                    Select Case colIndex
+                        Case ITEM_ECOL.Extra
+                            ' A new row is appended only on Enter in the Extra column. The row
+                            ' must be the last one holding a unit, the unit must be filled in, and
+                            ' ValidateXML must pass.
+                            Dim ID As Integer = LastUnitAddedGridRow(grd)
+                            Dim str_ExtraUnit As String = grd.GetItemDataObject(rowIndex, colIndex)
+                            If ID >= 1 AndAlso (rowIndex = ID) AndAlso str_ExtraUnit <> "" Then
+
+                                If ValidateXML() Then
+
+                                    ' The row is appended first so that StyleDetails can style the
+                                    ' new row at rowIndex + 1. The date columns are restyled on
+                                    ' the current row.
+                                    AppendGridrows()
+                                    StyleDetails(rowIndex + 1)
+                                    StyleExpiryDateColumn(rowIndex, ITEM_ECOL.ExpiryDate, True)
+                                    StyleManufacturingDateColumn(rowIndex, ITEM_ECOL.ManufactureDate, True)
+                                    e.Handled = True
+
+
+                                    If grd.RowCount > 1 Then
+                                        ' If no control named GridVertScrollBar was found, scrd(0)
+                                        ' throws and the exception is logged.
+                                        scrv = CType(scrd(0), ScrollBar)
+
+                                        ' Scrolls to the new row, clamped to the bar's Maximum.
+                                        ' For example, Maximum 5 and rowIndex 7 gives 5, while
+                                        ' rowIndex 3 gives 4.
+                                        scrv.Value = IIf((scrv.Maximum >= rowIndex + 1), rowIndex + 1, scrv.Maximum)
+                                    End If
+
+                                End If
+                            End If
+                    End Select
+                Case Keys.Escape
+                    RollBack()
+            End Select
+
+        Catch ex As Exception
+            log.Error(ex)
+        End Try
+    End Sub
+
+    Private Sub GridLoad()
+        Try
+            ' Data is loaded before the styling calls, which work on the loaded rows.
+            grd_LoadData(grd, UnitAllocationDataTable)
+
+            StyleColumns(grd, ITEM_ECOL.Extra, ITEM_ECOL.Rate, ITEM_ECOL.Per, ITEM_ECOL.Discount, ITEM_ECOL.Amount)
+            FormatColumns(grd, True, True, True, False, False, True, ITEM_ECOL.Rate, ITEM_ECOL.Amount)
+
+            StyleReadOnlyColumns(grd, False, ITEM_ECOL.Rate)
+
+            StyleQuantityColumn(grd, False, False)
+            grd.CurrentCell = New GridCurrentCell(grd, 2, 1)
+            grd.Enabled = True
+        Catch ex As Exception
+            log.Error(ex)
+        End Try
+
+    End Sub
+
+
+    Private Sub StyleBlankRow(ByVal iRow As Integer)
+        Try
+            grd.Row(iRow).Cells(ITEM_ECOL.Rate).ReadOnly = False
+            grd.Row(iRow).Cells(ITEM_ECOL.Rate).BackColor = clrEditableCell
+            grd.Row(iRow).Cells(ITEM_ECOL.ActualQty).ReadOnly = False
+            grd.Row(iRow).Cells(ITEM_ECOL.ActualQty).BackColor = clrEditableCell
+
+            ' Rows.Count is used as a Boolean, so this runs only when at least one unit row
+            ' exists.
+            If dtUnits IsNot Nothing AndAlso dtUnits.Rows.Count Then
+                ' Extra becomes editable only when there is more than one unit. With a single
+                ' unit, the Per column is locked instead.
+                If Me.dtUnits.Rows.Count > 1 Then
+                    grd.Row(iRow).Cells(ITEM_ECOL.Extra).ReadOnly = False
+                    grd.Row(iRow).Cells(ITEM_ECOL.Extra).Enabled = True
+                    grd.Row(iRow).Cells(ITEM_ECOL.Extra).BackColor = clrEditableCell
+                    grd.Row(iRow).Cells(ITEM_ECOL.Extra).ReadOnly = False
+                Else
+                    grd.Row(iRow).Cells(ITEM_ECOL.Per).ReadOnly = True
+                End If
+            End If
+        Catch ex As Exception
+            log.Error(ex)
+        End Try
+
+    End Sub
+
+    Private Sub StyleTracking(ByVal iRow As Integer)
+        Try
+
+            If dtUnits IsNot Nothing AndAlso dtUnits.Rows.Count Then
+                ' For items with an additional unit, the Extra cell is locked and drawn as
+                ' non-editable.
+                If StockItem.HasAdditionalUnit Then
+                    grd.Row(iRow).Cells(ITEM_ECOL.Extra).ReadOnly = True
+                    grd.Row(iRow).Cells(ITEM_ECOL.Extra).BackColor = clrNoneditableCell
+                End If
+
+            End If
+
+        Catch ex As Exception
+            log.Error(ex)
+        End Try
+
+    End Sub
+    Private Sub LastRowDelete(ByVal iRow As Integer, ByVal iCol As Integer, Optional ByVal bIsKeypress As Boolean = False)
+        Try
+            Dim Gr As GridExtensions.DataEntryGrid = grd
+            ' Clears the row's styles first, then re-enables its cells, restyles it as blank and
+            ' recalculates the quantity.
+            ClearRowCellStyles(Gr, iRow, iCol)
+
+            ' On the keypress path, cells keep their Enabled state and only the date columns are
+            ' restyled.
+            If Not bIsKeypress Then
+                Gr.Rows(iRow).Cells(ITEM_ECOL.Extra).Enabled = True
+                Gr.Rows(iRow).Cells(ITEM_ECOL.ActualQty).Enabled = True
+                Gr.Rows(iRow).Cells(ITEM_ECOL.ManufactureDate).Enabled = True
+                Gr.Rows(iRow).Cells(ITEM_ECOL.ExpiryDate).Enabled = True
+            End If
+
+            '------------------------------------------
+            StyleBlankRow(iRow)
+            CalculateQuantity(iRow, bIsKeypress)
+            If bIsKeypress = True Then
+                StyleExpiryDateColumn(iRow, ITEM_ECOL.ExpiryDate, True)
+                StyleManufacturingDateColumn(iRow, ITEM_ECOL.ManufactureDate, True)
+            End If
+            'setting Mfg and expiry date Style 
+        Catch ex As Exception
+            log.Error(ex)
+        End Try
+
+    End Sub
+    Private Sub StyleMfgExpiryRow(ByVal iRow As Integer)
+        Try
+            ' ReplaceExistingText makes typing in a date cell overwrite its text instead of
+            ' inserting into it.
+            Me.grd(iRow, ITEM_ECOL.ExpiryDate).BackColor = clrEditableCell
+            Me.grd(iRow, ITEM_ECOL.ExpiryDate).ReadOnly = False
+            Me.grd(iRow, ITEM_ECOL.ExpiryDate).ReplaceExistingText = True
+            Me.grd(iRow, ITEM_ECOL.ManufactureDate).BackColor = clrEditableCell
+            Me.grd(iRow, ITEM_ECOL.ManufactureDate).ReadOnly = False
+            Me.grd(iRow, ITEM_ECOL.ManufactureDate).ReplaceExistingText = True
+        Catch ex As Exception
+            log.Error(ex)
+        End Try
+
+    End Sub
+    Private Sub AcceptScreen(ByRef e As System.ComponentModel.CancelEventArgs)
+        Try
+
+            'to stop the validatecell event
+            SuppressValidation = True
+            ' e.Cancel is not set here, so a failed check only stops this method and does not
+            ' cancel the accept.
+            If Not (ValidateGrid(grd.RowCount - 1, ITEM_ECOL.ActualQty, "0", -1)) Then Exit Sub
+
+
+        Catch ex As Exception
+            log.Error(ex)
+        End Try
+    End Sub
+#End Region
+'----------------------------------
+#Region " Functions"
+    Public Sub BeforeLoad()
+        Try
+            ' The grid is loaded and made read-only before the existing batch values are filled
+            ' in.
+            GridLoad()
+            grd.Enabled = True
+            GridReadOnly(Me.grd)
+            ExistingBatchDetailsFillInGrid(Me, grd, "Batch Name", 2)
+            ExistingBatchDetailsFillInGrid(Me, grd, "Expiry Date", 3)
+            ExistingBatchDetailsFillInGrid(Me, grd, "Manufacturing Date", 4)
+
+
+        Catch ex As Exception
+            log.Error(ex)
+        End Try
+
+    End Sub
+
+
+    ''' <summary>
+    ''' Fills dtGodown table with all godowns
+    ''' </summary>
+    ''' <remarks></remarks>
+    Private Sub FillGodownsDataTable()
+        Try
+            ' On failure the error is logged and dtGodown keeps its previous value, which is
+            ' Nothing at first.
+            dtGodown = CType(TPPI.GetGodowns(New String() {"GodownId", "GstNewId", "Name"}, True, True), DataTable)
+
+
+        Catch ex As Exception
+            log.Error(ex)
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' Autofill quantity in first row
+    ''' </summary>
+    ''' <param name="currentRow">Current row</param>
+    ''' <remarks></remarks>
+    Private Sub AutoFillQuantity(ByVal currentRow As Integer)
+        Try
+
+
+            If grd.RowCount < 3 Then
+                Exit Sub
+            End If
+
+        Catch ex As Exception
+            log.Error(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Sets the parameters in grid for row to be on initial stage
+    ''' </summary>
+    ''' <param name="sParam1">Parameter column 1</param>
+    ''' <param name="sParam2">Parameter column 2</param>
+    ''' <param name="sParam3">Parameter column 3 </param>
+    ''' <remarks></remarks>
+    Private Sub SetParamForPFormatRow(ByVal sParam1 As String, ByVal sParam2 As String, ByVal sParam3 As String, ByVal nRow As String)
+
+        Try
+
+            ' nRow is a String that grd.Item uses as the row. Columns 2 and 3 are ITEM_ECOL.Extra
+            ' and ITEM_ECOL.Godown.
+            With grd
+                'Godown ID column
+                .Item(nRow, 0) = sParam1
+                'Description column
+                .Item(nRow, 2) = sParam2
+                'Debit column
+                .Item(nRow, 3) = sParam3
+            End With
+
+        Catch ex As Exception
+            log.Error(ex)
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' Used to insert new rows in grid and to shift rows down while deleting
+    ''' </summary>
+    ''' <param name="iRow">Current row where row is to be inserted</param>
+    ''' <remarks></remarks>
+    ''' -----------------------------------------------------------------------------
+    Private Sub InsertRows(ByVal iRow As Integer)
+        Try
+            ' Rows at and below iRow move down by one.
+            grd.InsertRow(iRow)
+
+        Catch ex As Exception
+            log.Error(ex)
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' Fills row in grid for Godowns dropdown
+    ''' </summary>
+    ''' <param name="iRow"></param>
+    ''' <remarks>
+    ''' </remarks>
+    ''' -----------------------------------------------------------------------------
+    Private Sub FillComboForGodown(ByVal iRow As Integer)
+        Try
+        Catch ex As Exception
+            log.Error(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Validates a particular row in Grid
+    ''' </summary>
+    ''' <param name="iRow">Current row</param>
+    ''' <param name="iCol">Current column</param>
+    ''' <param name="sValue">Value of the current column</param>
+    ''' <param name="iID">Id variable</param>
+    ''' <returns>Boolean true or false</returns>
+    ''' <remarks></remarks>
+    Private Function ValidateGridDetailsRow(ByRef iRow As Integer, ByRef iCol As Integer, ByVal sValue As String, ByVal iID As Integer) As Boolean
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Validates a particular row in batch Allocation Grid
+    ''' </summary>
+    ''' <param name="iRow">Current row</param>
+    ''' <param name="iCol">Current column</param>
+    ''' <param name="sValue">Value of the current column</param>
+    ''' <returns>Boolean true or false</returns>
+    ''' <remarks></remarks>
+    Private Function ValidateGridBatchAllocationRow(ByRef iRow As Integer, ByRef iCol As Integer, ByVal sValue As String) As Boolean
+        Return True
+    End Function
+
+    Private Function GetTotal(ByVal rowIndex As Integer, ByVal value As Decimal) As Decimal
+        Return 0
+    End Function
+
+    Private Function GetPartialTotal(ByVal rowIndex As Integer, ByVal value As Decimal) As Decimal
+        Return False
+    End Function
+
+
+    ''' <summary>
+    ''' Creates data structure, fills grid
+    ''' </summary>
+    ''' <remarks></remarks>
+    ''' -----------------------------------------------------------------------------
+    Private Sub StyleDetails(ByVal iRow As Integer)
+        Try
+            If dtUnits IsNot Nothing AndAlso dtUnits.Rows.Count Then
+                ' Grid row iRow maps to dtUnits row iRow - 1. A unit of a single space blanks the
+                ' Extra column and skips all styling below, including the dates.
+                If dtUnits.Rows(iRow - 1).Item("Units") = " " Then
+                    grd.Item(iRow, 2) = ""
+                    Exit Sub
+                End If
+            End If
+
+            If StockItem.HasAdditionalUnit Then
+
+                ' Inserts an empty row at iRow and clears its cells before the column styles are
+                ' reapplied to the grid.
+                grd.InsertRow(iRow)
+                grd.Row(iRow).Cells.Clear()
+                FormatColumns(grd, True, True, True, False, False, True, ITEM_ECOL.Rate, ITEM_ECOL.Amount)
+
+                StyleColumns(grd, ITEM_ECOL.Extra, ITEM_ECOL.Rate, ITEM_ECOL.Per, ITEM_ECOL.Discount, ITEM_ECOL.Amount)
+
+                StyleReadOnlyColumns(grd, False, ITEM_ECOL.Rate, ITEM_ECOL.Amount, ITEM_ECOL.ActualQty)
+                grd.Row(iRow).Cells(ITEM_ECOL.Discount).ReadOnly = False
+                grd.Row(iRow).Cells(ITEM_ECOL.Discount).BackColor = clrEditableCell
+
+                'It will append new red when appendgridrow is performed
+                grd.Distinct(ITEM_ECOL.Discount, True, , , 5)
+
+            End If
+            StyleExpiryDateColumn(iRow, ITEM_ECOL.ExpiryDate, True)
+            StyleManufacturingDateColumn(iRow, ITEM_ECOL.ManufactureDate, True)
+            StyleQuantityColumn(grd, False, False)
+
+        Catch ex As Exception
+            log.Error(ex)
+        End Try
+
+    End Sub
+
+    Private Function ValidateXML() As Boolean
+        Return False
+    End Function
+
+    Private Function SetConversionFactor(ByVal rowIndex As Integer, ByVal unit As Integer) As Decimal
+
+        Return 1
+    End Function
+
+    Private Function GetUnitIDFromSymbol(ByVal symbol As String) As Integer
+
+        Try
+            ' Returns the Id of the first unit whose S column matches the symbol. It returns 0
+            ' when there is no match or dtUnits is Nothing, because Rows(0) then throws.
+            Return FilterTable(dtUnits, "S", symbol).Rows(0)("Id")
+        Catch ex As Exception
+
+            Return 0
+        End Try
+    End Function
+    Private Function FillAmount(ByVal rowIndex As Integer, ByVal actualQuantity As Decimal, ByVal rate As Decimal, ByVal unit As String) As Decimal
+        ' Takes the first grid row whose Unit matches. If there is none, Rows(0) throws to the
+        ' caller, since this overload has no Try.
+        Dim dr As DataRow = FilterTable(grd.DataTable, "Unit", unit).Rows(0)
+        Dim cConversionFactor As Decimal = CalculateSaleUom(rate, dr("ConversionFactor"), dr("Decimal"))
+        ' Amount is actualQuantity times the sale rate that CalculateSaleUom derives from the
+        ' unit's conversion factor and decimal places.
+        Return actualQuantity * cConversionFactor
+    End Function
+
+    Private Function FillAmount(ByVal rowIndex As Integer, ByVal actualQuantity As Decimal, ByVal rate As Decimal, ByVal unit As Integer) As Decimal
+        Return FillAmount(rowIndex, actualQuantity, rate, CInt(SetConversionFactor(rowIndex, CInt(unit))))
+    End Function
+
+    ''' <summary>
+    ''' Validates grid for godowns and quantity. Standard validation function comes here.
+    ''' All other functions call this for validation
+    ''' </summary>
+    ''' <param name="rowIndex"></param>
+    ''' <param name="colIndex"></param>
+    ''' <param name="value"></param>
+    ''' <param name="id"></param>
+    ''' <returns></returns>
+    ''' <remarks></remarks>
+    Private Function ValidateGrid(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer) As Boolean
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Checks for duplicate values in grid godown column. IBAPI will also check for duplicate values, 
+    ''' but it will refresh the list before checking. Hence duplicate values are showing
+    ''' </summary>
+    ''' <param name="RowIndex"></param>
+    ''' <param name="ColIndex"></param>
+    ''' <returns></returns>
+    ''' <remarks></remarks>
+    ''' -----------------------------------------------------------------------------
+    Private Function CheckDuplicateGodown(ByVal RowIndex As Integer, ByVal ColIndex As Integer) As Boolean
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Checks for duplicate godowns in grid. 
+    ''' </summary>
+    ''' <param name="rowIndex">Row index from grid cell where user has entered a new value</param>
+    ''' <returns>Boolean. Godown has duplicates or not</returns>
+    ''' <remarks></remarks>
+    ''' -----------------------------------------------------------------------------
+    <Obsolete()> _
+    Private Function CheckDuplicateGodownOld(ByVal rowIndex As Integer) As Boolean
+
+        Return False
+    End Function
+    ''' <summary>
+    ''' Purpose: To check duplicate serial number in godown grid
+    ''' </summary>
+    ''' <remarks></remarks>
+    ''' -----------------------------------------------------------------------------------
+    Private Function CheckDuplicateSerialNumber() As Boolean
+
+        Return False
+
+    End Function
+    Public Sub NotifyInGrid(ByVal title As String, ByVal message As String, ByVal rowIndex As Integer, ByVal colIndex As Integer)
+        Try
+            grd.Notify(title, message, rowIndex, colIndex)
+
+        Catch ex As Exception
+            log.Error(ex)
+        End Try
+
+    End Sub
+
+    Protected Overrides Sub AfterMasterSave(ByVal bSaveFromVoucher As Boolean)
+        Try
+            ' The Tag is set before the base call, so anything reading grd.Tag during the base
+            ' save sees these column names.
+            grd.Tag = "Column2,Column3"
+            MyBase.AfterMasterSave(bSaveFromVoucher)
+
+        Catch ex As Exception
+            log.Error(ex)
+        End Try
+    End Sub
+    Protected Overrides Sub AfterMasterSave2(ByVal e As BELMEVEL.MasterSaveEventArgs)
+        Try
+            ' Same Tag value as AfterMasterSave, so both save paths leave the grid in the same
+            ' state.
+            grd.Tag = "Column2,Column3"
+            MyBase.AfterMasterSave2(e)
+
+        Catch ex As Exception
+            log.Error(ex)
+        End Try
+    End Sub
+
+    Private Sub TotalOnLabel(ByVal iRow As Integer, ByVal iCol As Integer)
+
+        Try
+
+            ' Totals are read from grid row 0 whatever iRow and iCol are.
+            Panel1.Text1 = ToCommaSeparatedString(grd.Item(0, ITEM_ECOL.BilledQty))
+            Panel1.Text2 = ToCommaSeparatedString(grd.Item(0, ITEM_ECOL.ActualQty))
+            Panel1.Text3 = ToCommaSeparatedString(grd.Item(0, ITEM_ECOL.Amount))
+        Catch ex As Exception
+            log.Error(ex)
+        End Try
+    End Sub
+
+    Public Sub FillBatchDetails()
+        Try
+            FillBatchDetailsTable(grd)
+        Catch ex As Exception
+            log.Error(ex)
+        End Try
+    End Sub
+    Public Sub GetBatchDetails()
+        Try
+            GetBatchDetailsTable(grd)
+
+        Catch ex As Exception
+            log.Error(ex)
+        End Try
+    End Sub
+    Private Function ValidateData() As Boolean
+
+        Return True
+    End Function
+    Private Function ValidateGodownAndBatch() As Boolean
+        Return True
+    End Function
+
+    Private Function ValidateBeforeClosing() As Boolean
+        Return True
+    End Function
+
+
+    <Obsolete()> _
+    Private Function CheckBeforeClosing1() As Boolean
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Calculates the decimal places in base unit which is used to calculate the amount according to the quantity
+    ''' </summary>
+    ''' <param name="BaseUnitID">Base Unit ID to be send for which decimal places has to be calculated</param>
+    ''' <returns></returns>
+    ''' <remarks>This is required Only in item allocation as it is needed.Since Actual quantity may be decimal values
+    ''' Also for Non stock items actual quantity can be decimal and we are not storing actual quantity in Db for non stock item</remarks>
+    Private Function GetDecimalPlaces(ByVal BaseUnitID As String) As Integer
+        Return 0
+    End Function
+
+    Private Function showSerialNoDetails(ByRef rowIndex As Integer, ByVal sValue As String) As Boolean
+
+
+        Return False
+
+    End Function
+    Private Sub ShowBatchAllocationAttributeDetailsForm(ByVal rowIndex As Integer, ByVal value As Decimal)
+    End Sub
+    Private Function showExtraUnitsOpeningBalance(ByRef rowIndex As Integer, ByVal sValue As String) As Boolean
+
+        Return False
+    End Function
+#End Region
+
+End Class

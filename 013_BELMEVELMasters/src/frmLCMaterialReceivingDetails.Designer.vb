@@ -1,0 +1,229 @@
+Imports Landevel.UI
+
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmLCMaterialReceivingDetails
+    Inherits BaseDialog2
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.txtGoodsReceivedQty = New Landevel.UI.XpTextBox2
+        Me.dtGoodsReceivedDate = New BELMEVEL.UI.Controls.TallyDateBlank2
+        Me.dtDocSendToPort = New BELMEVEL.UI.Controls.TallyDateBlank2
+        Me.dtCurrencyFixingDate = New BELMEVEL.UI.Controls.TallyDateBlank2
+        Me.txtCurrencyRate = New Landevel.UI.XpTextBox2
+        Me.txtCommInvoiceQty = New Landevel.UI.XpTextBox2
+        Me.txtCommInvoiceValue = New Landevel.UI.XpTextBox2
+        Me.txtCustomInvoiceValue = New Landevel.UI.XpTextBox2
+        Me.dtBillOfEntryDate = New BELMEVEL.UI.Controls.TallyDateBlank2
+        Me.txtBillOfEntryNo = New Landevel.UI.XpTextBox2
+        Me.Label13 = New System.Windows.Forms.Label
+        Me.txtInvCoverNoteNo = New Landevel.UI.XpTextBox2
+        Me.dtClearingDate = New BELMEVEL.UI.Controls.TallyDateBlank2
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.Label4 = New System.Windows.Forms.Label
+        Me.Label5 = New System.Windows.Forms.Label
+        Me.Label6 = New System.Windows.Forms.Label
+        Me.Label7 = New System.Windows.Forms.Label
+        Me.Label8 = New System.Windows.Forms.Label
+        Me.Label9 = New System.Windows.Forms.Label
+        Me.Label10 = New System.Windows.Forms.Label
+        Me.Label11 = New System.Windows.Forms.Label
+        Me.Label12 = New System.Windows.Forms.Label
+        Me.txtCFCompany = New Landevel.UI.XpTextBox2
+        Me.txtInsuranceAmount = New Landevel.UI.XpTextBox2
+        Me.txtBLAWBCNNo = New Landevel.UI.XpTextBox2
+        Me.dtBLAWBCNDate = New BELMEVEL.UI.Controls.TallyDateBlank2
+        Me.txtVesselName = New Landevel.UI.XpTextBox2
+        Me.txtVoyageNo = New Landevel.UI.XpTextBox2
+        Me.txtPortOfLoading = New Landevel.UI.XpTextBox2
+        Me.txtCommercialInvNo = New Landevel.UI.XpTextBox2
+        Me.dtCommercialInvDate = New BELMEVEL.UI.Controls.TallyDateBlank2
+        Me.Label14 = New System.Windows.Forms.Label
+        Me.Label15 = New System.Windows.Forms.Label
+        Me.Label16 = New System.Windows.Forms.Label
+        Me.Label17 = New System.Windows.Forms.Label
+        Me.Label18 = New System.Windows.Forms.Label
+        Me.Label19 = New System.Windows.Forms.Label
+        Me.Label20 = New System.Windows.Forms.Label
+        Me.Label21 = New System.Windows.Forms.Label
+        Me.Label22 = New System.Windows.Forms.Label
+        Me.Label23 = New System.Windows.Forms.Label
+        Me.cmbLocalCurrency = New Landevel.UI.XpLookUpComboBox
+        Me.TableLayoutPanel1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'TableLayoutPanel1
+        '
+        Me.TableLayoutPanel1.Controls.Add(Me.Label1)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtGoodsReceivedQty)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label2)
+        Me.TableLayoutPanel1.Controls.Add(Me.dtGoodsReceivedDate)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label3)
+        Me.TableLayoutPanel1.Controls.Add(Me.dtDocSendToPort)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label4)
+        Me.TableLayoutPanel1.Controls.Add(Me.dtCurrencyFixingDate)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label5)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtCurrencyRate)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label6)
+        Me.TableLayoutPanel1.Controls.Add(Me.cmbLocalCurrency)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label7)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtCommInvoiceQty)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label8)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtCommInvoiceValue)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label9)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtCustomInvoiceValue)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label10)
+        Me.TableLayoutPanel1.Controls.Add(Me.dtBillOfEntryDate)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label11)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtBillOfEntryNo)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label12)
+        Me.TableLayoutPanel1.Controls.Add(Me.dtClearingDate)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label13)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtInvCoverNoteNo)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label14)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtCFCompany)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label15)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtInsuranceAmount)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label16)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtBLAWBCNNo)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label17)
+        Me.TableLayoutPanel1.Controls.Add(Me.dtBLAWBCNDate)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label18)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtVesselName)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label19)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtVoyageNo)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label20)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtPortOfLoading)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label21)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtCommercialInvNo)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label22)
+        Me.TableLayoutPanel1.Controls.Add(Me.dtCommercialInvDate)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label23)
+        Me.TableLayoutPanel1.ColumnCount = 2
+        Me.TableLayoutPanel1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TableLayoutPanel1.Name = "TableLayoutPanel1"
+        '
+        'Labels and inputs
+        '
+        Me.Label1.Name = "Label1"
+        Me.txtGoodsReceivedQty.Name = "txtGoodsReceivedQty"
+        Me.dtGoodsReceivedDate.Name = "dtGoodsReceivedDate"
+        Me.dtDocSendToPort.Name = "dtDocSendToPort"
+        Me.dtCurrencyFixingDate.Name = "dtCurrencyFixingDate"
+        Me.txtCurrencyRate.Name = "txtCurrencyRate"
+        Me.txtCommInvoiceQty.Name = "txtCommInvoiceQty"
+        Me.txtCommInvoiceValue.Name = "txtCommInvoiceValue"
+        Me.txtCustomInvoiceValue.Name = "txtCustomInvoiceValue"
+        Me.dtBillOfEntryDate.Name = "dtBillOfEntryDate"
+        Me.txtBillOfEntryNo.Name = "txtBillOfEntryNo"
+        Me.Label13.Name = "Label13"
+        Me.txtInvCoverNoteNo.Name = "txtInvCoverNoteNo"
+        Me.dtClearingDate.Name = "dtClearingDate"
+        Me.Label2.Name = "Label2"
+        Me.Label3.Name = "Label3"
+        Me.Label4.Name = "Label4"
+        Me.Label5.Name = "Label5"
+        Me.Label6.Name = "Label6"
+        Me.Label7.Name = "Label7"
+        Me.Label8.Name = "Label8"
+        Me.Label9.Name = "Label9"
+        Me.Label10.Name = "Label10"
+        Me.Label11.Name = "Label11"
+        Me.Label12.Name = "Label12"
+        Me.txtCFCompany.Name = "txtCFCompany"
+        Me.txtInsuranceAmount.Name = "txtInsuranceAmount"
+        Me.txtBLAWBCNNo.Name = "txtBLAWBCNNo"
+        Me.dtBLAWBCNDate.Name = "dtBLAWBCNDate"
+        Me.txtVesselName.Name = "txtVesselName"
+        Me.txtVoyageNo.Name = "txtVoyageNo"
+        Me.txtPortOfLoading.Name = "txtPortOfLoading"
+        Me.txtCommercialInvNo.Name = "txtCommercialInvNo"
+        Me.dtCommercialInvDate.Name = "dtCommercialInvDate"
+        Me.Label14.Name = "Label14"
+        Me.Label15.Name = "Label15"
+        Me.Label16.Name = "Label16"
+        Me.Label17.Name = "Label17"
+        Me.Label18.Name = "Label18"
+        Me.Label19.Name = "Label19"
+        Me.Label20.Name = "Label20"
+        Me.Label21.Name = "Label21"
+        Me.Label22.Name = "Label22"
+        Me.Label23.Name = "Label23"
+        Me.cmbLocalCurrency.Name = "cmbLocalCurrency"
+        '
+        'frmLCMaterialReceivingDetails
+        '
+        Me.Controls.Add(Me.TableLayoutPanel1)
+        Me.Name = "frmLCMaterialReceivingDetails"
+        Me.TableLayoutPanel1.ResumeLayout(False)
+        Me.TableLayoutPanel1.PerformLayout()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents txtGoodsReceivedQty As Landevel.UI.XpTextBox2
+    Friend WithEvents dtGoodsReceivedDate As BELMEVEL.UI.Controls.TallyDateBlank2
+    Friend WithEvents dtDocSendToPort As BELMEVEL.UI.Controls.TallyDateBlank2
+    Friend WithEvents dtCurrencyFixingDate As BELMEVEL.UI.Controls.TallyDateBlank2
+    Friend WithEvents txtCurrencyRate As Landevel.UI.XpTextBox2
+    Friend WithEvents txtCommInvoiceQty As Landevel.UI.XpTextBox2
+    Friend WithEvents txtCommInvoiceValue As Landevel.UI.XpTextBox2
+    Friend WithEvents txtCustomInvoiceValue As Landevel.UI.XpTextBox2
+    Friend WithEvents dtBillOfEntryDate As BELMEVEL.UI.Controls.TallyDateBlank2
+    Friend WithEvents txtBillOfEntryNo As Landevel.UI.XpTextBox2
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents txtInvCoverNoteNo As Landevel.UI.XpTextBox2
+    Friend WithEvents dtClearingDate As BELMEVEL.UI.Controls.TallyDateBlank2
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents txtCFCompany As Landevel.UI.XpTextBox2
+    Friend WithEvents txtInsuranceAmount As Landevel.UI.XpTextBox2
+    Friend WithEvents txtBLAWBCNNo As Landevel.UI.XpTextBox2
+    Friend WithEvents dtBLAWBCNDate As BELMEVEL.UI.Controls.TallyDateBlank2
+    Friend WithEvents txtVesselName As Landevel.UI.XpTextBox2
+    Friend WithEvents txtVoyageNo As Landevel.UI.XpTextBox2
+    Friend WithEvents txtPortOfLoading As Landevel.UI.XpTextBox2
+    Friend WithEvents txtCommercialInvNo As Landevel.UI.XpTextBox2
+    Friend WithEvents dtCommercialInvDate As BELMEVEL.UI.Controls.TallyDateBlank2
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents cmbLocalCurrency As Landevel.UI.XpLookUpComboBox
+End Class

@@ -1,0 +1,224 @@
+Imports System.ComponentModel
+Imports WCLcs
+Partial Public Class frmProjects
+    Inherits MasterBaseNew
+    Implements IDataEntry _
+                    , IWindowID _
+                    , IMultiUserSecurity
+
+
+    ''' <summary>
+    ''' The project being edited. While it is Nothing, InternalSave reports success without saving
+    ''' anything.
+    ''' </summary>
+    Private prj As IProject
+
+    Private Sub SetMaxAndMinOfDateControls()
+        Dim stStartDate, stEndDate As String
+        Dim stStatus As String
+    End Sub
+    Private Sub frmProjects_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    End Sub
+    Private Sub frmProject_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    End Sub
+
+    Private Sub frmProject_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    End Sub
+
+    Private Sub ITrackFeatures_FeaturesChanged() Implements ITrackFeatures.FeaturesChanged
+    End Sub
+
+    Private Sub ToggleCreateMode(ByVal bCreate As Boolean)
+
+    End Sub
+
+    Public Sub CreateNew() Implements IDataEntry.CreateNew
+        ' The current entry is saved first. If that save returns False because the data is
+        ' invalid, the current entry stays loaded and no new project is created.
+        If InternalSave() = True Then
+            Dim oldWID As String = prj.PrimeWindowID
+            prj = DAL.primeData.CreateProject
+
+            ' The new project is saved at once, before any of its fields are filled in.
+            DAL.primeData.SaveProject(prj)
+
+            '.....setting value null ...............
+            Me.dtStartDate.Value = Nothing
+            Me.dtEndDate.Value = Nothing
+            Me.dtProjectedDate.Value = Nothing
+            ' The parent list is refilled after the save above.
+            FillParentProjects()
+            '.....ends.........
+        End If
+
+
+    End Sub
+
+    Private Sub CancelEntry() Implements IDataEntry.CancelEntry
+        DAL.primeData.CancelEntry()
+    End Sub
+
+    Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
+
+        ' Deletion goes ahead only if the user answers Yes to the question built from this
+        ' project's window state.
+        If ApplicationAssistance.AskDeleteQuestion(CurrentEventManager.CurrentState(prj.PrimeWindowID)) = Windows.Forms.DialogResult.Yes Then
+
+            ' Delete returns False when the project is referenced in transactions. The entry then
+            ' stays loaded and only the message is shown.
+            If Not prj.Delete() Then
+                MsgBox("The selected item cannot be deleted since it is referenced in various transactions.", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, ApplicationAssistance.ApplicationName)
+            Else
+                CreateNew()
+            End If
+        End If
+    End Sub
+
+    Private Sub PrintDirect() Implements IDataEntry.PrintDirect
+    End Sub
+
+    Private Sub PrintPreview() Implements IDataEntry.PrintPreview
+    End Sub
+
+    ''' <summary>
+    ''' Returns True when there is no project or no change, and False only when IsValidData fails.
+    ''' Exceptions are rethrown to the caller.
+    ''' </summary>
+    Private Function InternalSave() As Boolean
+        Try
+            If prj Is Nothing Then Return True
+            UpdateData()
+            If prj.HasChanges = False Then
+                Return True
+            Else
+                SetMaxAndMinOfDateControls()
+                ' IsValidData checks the project as it stands, before the control values below are
+                ' copied into it.
+                If prj.IsValidData = False Then
+                    Return False
+                End If
+                prj.Name = txtName.Text
+                prj.Description = txtDescription.Text
+                prj.UnderId = cmbUnder.EditValue
+                prj.EstimatedStartDate = dtStartDate.Value
+                prj.EstimatedCompletionDate = dtProjectedDate.Value
+                prj.EstimatedEndDate = dtEndDate.Value
+                ' The status value is converted with Utils.iMyReal, while UnderId takes the raw
+                ' EditValue.
+                prj.StatusId = Utils.iMyReal(cmbStatus.EditValue)
+
+                DAL.primeData.SaveProject(prj)
+                ' UpdateData runs again after the save and before DoPostSaveWork.
+                UpdateData()
+                DoPostSaveWork()
+                Return True
+            End If
+        Catch ex As Exception
+            Throw
+            Return False
+        End Try
+    End Function
+    Private Function InternalSaveAs(ByVal newName As String) As Boolean
+
+
+    End Function
+
+    Public Function Save() As Boolean Implements IDataEntry.Save
+        Return InternalSave()
+    End Function
+    Public Function SaveAs() As Boolean Implements IDataEntry.SaveAs
+        Return InternalSaveAs(GetNewName())
+    End Function
+
+    Public Sub SynchronizeData() Implements IDataEntry.SynchronizeData
+    End Sub
+
+    Private Sub cmbUnder_SelectedValueChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    End Sub
+    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    End Sub
+
+    Private Sub cmbUnder_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cmbUnder.KeyDown
+
+    End Sub
+    Private Sub cmbStatus_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        Dim stStatus As String
+        If IsNothing(cmbStatus.EditValue) Then
+
+            stStatus = "completed"
+        Else
+            stStatus = cmbStatus.GetDescription(cmbStatus.View.FocusedRowHandle)
+        End If
+        SetMaxAndMinOfDateControls()
+
+    End Sub
+
+    Protected Overrides Sub AfterMasterSave2(ByVal e As MasterSaveEventArgs)
+        ' Nothing is saved when the base master save was cancelled. InternalSave's result is
+        ' ignored here, so invalid data is not reported back.
+        If (e.Cancel) Then Return
+        InternalSave()
+    End Sub
+
+    Public Function GetWindowID() As String Implements IWindowID.GetWindowID
+        Return Nothing
+    End Function
+
+    Public Function GetMultiUserSecurityID() As MultiUserSecurity Implements IMultiUserSecurity.GetMultiUserSecurityID
+        Return MultiUserSecurity.Project
+    End Function
+
+    Private Sub txtName_Validating(ByVal eventSender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtName.Validating
+
+    End Sub
+
+    Private Sub txtDescription_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+
+    End Sub
+
+    Private Sub cmbUnder_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cmbUnder.Validating
+
+    End Sub
+
+    Private Sub cmbStatus_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+
+    End Sub
+
+    Private Sub dtStartDate_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+
+    End Sub
+
+    Private Sub dtEndDate_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+
+    End Sub
+
+    Private Sub dtProjectedDate_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+        SetMaxAndMinOfDateControls()
+    End Sub
+
+    Private Sub FillParentProjects(Optional ByVal ID As Integer = -1)
+
+
+    End Sub
+
+    Private Sub FillProjects(Optional ByVal ID As Integer = -1)
+
+    End Sub
+
+
+    Private Sub FillStatus()
+
+
+    End Sub
+
+    Protected Overrides Sub RefreshChild()
+        ' The base refresh runs before the parent and status lists are refilled.
+        MyBase.RefreshChild()
+        FillParentProjects()
+        FillStatus()
+    End Sub
+
+
+    Protected Overrides Sub ShowSearchMaster()
+    End Sub
+End Class

@@ -1,0 +1,129 @@
+Public Class frmTender
+    Inherits MasterBaseNew
+    Implements IDataEntry, IWindowID
+
+#Region "Variables"
+    Private tender As BELMEVEL.Masters.ITender
+#End Region
+
+#Region "Fill Methods"
+    Private Sub FillUnderView()
+    End Sub
+
+    Private Sub FillcmbUnderView(Optional ByVal ID As Integer = -1)
+    End Sub
+
+    Private Sub FillPeriodType()
+    End Sub
+
+    Private Sub FillLedger()
+    End Sub
+
+    Private Sub FillCurrency()
+    End Sub
+#End Region
+
+#Region "FormControlEvents"
+
+    Private Sub frmTender_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    End Sub
+
+    ''' <summary>
+    ''' Overrides the base handler, so the base logic runs only if this method calls MyBase.
+    ''' </summary>
+    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    End Sub
+
+#End Region
+
+#Region "Command Button Click"
+    'The following mehotds are inherited from the base class of the current control by a process known as "Override"
+    ' The functionality of overriding the methods of the base are dependent on the nature of the current constrol
+    'The base class can be a user control or a form
+    Private Sub FeaturesChanged() Implements ITrackFeatures.FeaturesChanged
+    End Sub
+
+    ''' <summary>
+    ''' These are Private but implement IDataEntry, so outside code can reach them only through an
+    ''' IDataEntry reference.
+    ''' </summary>
+    Private Sub CancelEntry() Implements IDataEntry.CancelEntry
+    End Sub
+
+    Private Sub PrintDirect() Implements IDataEntry.PrintDirect
+    End Sub
+
+    Private Sub PrintPreview() Implements IDataEntry.PrintPreview
+    End Sub
+
+    ''' <summary>
+    ''' Declared Overloads, not Overrides, so a call through a MasterBaseNew reference never reaches
+    ''' this version. The same applies to Save below.
+    ''' </summary>
+    Public Overloads Sub CreateNew()
+    End Sub
+
+    Private Function InternalSave() As Boolean
+    End Function
+
+    Private Function InternalSaveAs(ByVal newName As String) As Boolean
+    End Function
+
+    Public Overloads Function Save() As Boolean
+    End Function
+
+    Public Function SaveAs() As Boolean
+    End Function
+
+    Private Sub SynchronizeData() Implements IDataEntry.SynchronizeData
+    End Sub
+
+    Public Sub DeleteEntry()
+    End Sub
+
+    Protected Overrides Sub AfterMasterSave2(ByVal e As BELMEVEL.MasterSaveEventArgs)
+    End Sub
+
+    ''' <summary>
+    ''' Setting e.Cancel to True keeps the form open.
+    ''' </summary>
+    Protected Overrides Sub FormIsClosing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+
+
+#End Region
+
+#Region "Validations"
+    Public Function GetWindowID() As String Implements IWindowID.GetWindowID
+    End Function
+    ''' <summary>
+    ''' In these Validating handlers, setting e.Cancel keeps focus on the control until its value
+    ''' passes.
+    ''' </summary>
+    Private Sub txtName_Validating(ByVal eventSender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+
+    Private Sub cboFormat_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+    Private Sub cboLedger_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+
+    Private Sub cboCurrency_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+
+    Private Sub chkIsActive_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+
+    Private Sub txtValidationMask_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+
+    Private Sub cboLedger_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    End Sub
+
+    Private Sub cboCurrency_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    End Sub
+
+
+#End Region
+
+End Class

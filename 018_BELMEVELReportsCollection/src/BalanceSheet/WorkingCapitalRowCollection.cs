@@ -1,0 +1,18 @@
+using System;
+using BELMEVEL.Reports.Collection;
+
+namespace BELMEVEL.Reports.Collection.BalanceSheet {
+    [Serializable]
+    public class WorkingCapitalRowCollection: MyCollection<IWorkingCapitalRow>, IWorkingCapitalRowCollection {
+        /// <summary>
+        /// One line per working-capital row; a null item throws.
+        /// </summary>
+        public override string ToString() {
+            System.Text.StringBuilder s = new System.Text.StringBuilder();
+            this.ForEach(delegate(IWorkingCapitalRow item){
+                    s.AppendLine(item.ToString());
+            });
+            return s.ToString();
+        }
+    }
+}

@@ -1,0 +1,10 @@
+namespace BELMEVEL.Reports.Collection.CostBreakUpOfLedger
+{
+    /// <summary>
+    /// Row list used at every nesting level.
+    /// </summary>
+    public interface IRowCollection : IMyCollection<IRow>
+	{
+        new string ToString();
+	}
+}

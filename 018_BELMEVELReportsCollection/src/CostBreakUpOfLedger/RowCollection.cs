@@ -1,0 +1,66 @@
+using System;
+using System.Text;
+using System.Xml.Serialization;
+using System.Data;
+
+
+using BELMEVEL.Reports.Collection.Common;
+
+namespace BELMEVEL.Reports.Collection.CostBreakUpOfLedger
+{
+    /// <summary>
+    /// Ledger cost break-up rows. ToString returns the collection XML followed by each row
+    /// serialized on its own.
+    /// </summary>
+    [Serializable]
+    public class RowCollection: MyCollection<IRow>, IRowCollection
+    {
+                
+        #region "ToString"
+
+        public override string ToString()
+        {
+
+            System.IO.MemoryStream stream = new System.IO.MemoryStream();
+
+            XmlSerializer serializer = new XmlSerializer(this.GetType());
+
+            serializer.Serialize(stream, this);
+
+            StringBuilder s = new StringBuilder();
+
+
+            this.ForEach(
+
+                            delegate(IRow item)
+
+                            {
+
+                                System.IO.MemoryStream stream1 = new System.IO.MemoryStream();
+
+                                // A serializer is created for each row's runtime type because the
+                                // items are held as IRow.
+                                XmlSerializer serializer1 = new XmlSerializer(item.GetType());
+
+                                serializer1.Serialize(stream1, item);
+
+                                byte[] itemarr = stream1.ToArray();
+
+                                s.Append(ASCIIEncoding.ASCII.GetString(itemarr));
+
+                            }
+
+                        );
+
+
+
+            byte[] arr = stream.ToArray();
+
+            // The result joins several XML documents, each with its own declaration, and an empty
+            // collection gives only the first.
+            return ASCIIEncoding.ASCII.GetString(arr) + s.ToString();
+
+        }
+        #endregion
+    }
+}

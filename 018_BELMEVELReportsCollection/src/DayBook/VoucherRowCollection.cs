@@ -1,0 +1,62 @@
+using System;
+using System.Data;
+using System.Xml.Serialization;
+
+using BELMEVEL.Reports.Collection.Common;
+using System.Text;
+
+namespace BELMEVEL.Reports.Collection.DayBook
+{
+    /// <summary>
+    /// Day book voucher rows. ToString returns the collection XML with each row's own XML appended
+    /// after it.
+    /// </summary>
+    [Serializable]
+    public class VoucherRowCollection : MyCollection<IVoucherRow>, IVoucherRowCollection
+    {
+        public override string ToString()
+        {
+
+            System.IO.MemoryStream stream = new System.IO.MemoryStream();
+
+            XmlSerializer serializer = new XmlSerializer(this.GetType());
+
+            serializer.Serialize(stream, this);
+
+            StringBuilder s = new StringBuilder();
+
+
+            this.ForEach(
+
+                            delegate(IVoucherRow item)
+
+                            {
+
+                                System.IO.MemoryStream stream1 = new System.IO.MemoryStream();
+
+                                // The element type is IVoucherRow, so the serializer is built from
+                                // each item's concrete type.
+                                XmlSerializer serializer1 = new XmlSerializer(item.GetType());
+
+                                serializer1.Serialize(stream1, item);
+
+                                byte[] itemarr = stream1.ToArray();
+
+                                s.Append(ASCIIEncoding.ASCII.GetString(itemarr));
+
+                            }
+
+                        );
+
+
+
+            byte[] arr = stream.ToArray();
+
+            // Collection first, then the rows in list order. Non-ASCII characters are lost through
+            // the ASCII decoding.
+            return ASCIIEncoding.ASCII.GetString(arr) + s.ToString();
+
+        }
+    }
+
+}

@@ -1,0 +1,63 @@
+using System;
+using System.Text;
+using System.Xml.Serialization;
+using System.Data;
+
+
+using BELMEVEL.Reports.Collection.Common;
+
+namespace BELMEVEL.Reports.Collection.Depreciation
+{
+    /// <summary>
+    /// Depreciation voucher detail rows. ToString gives the collection XML followed by one XML
+    /// document per row.
+    /// </summary>
+    [Serializable]
+    public class VoucherDetailRowCollection : MyCollection<IVoucherDetailRow>, IVoucherDetailRowCollection
+    {   
+       public override string ToString()
+        {
+
+            System.IO.MemoryStream stream = new System.IO.MemoryStream();
+
+            XmlSerializer serializer = new XmlSerializer(this.GetType());
+
+            serializer.Serialize(stream, this);
+
+            StringBuilder s = new StringBuilder();
+
+
+            this.ForEach(
+
+                            delegate(IVoucherDetailRow item)
+
+                            {
+
+                                System.IO.MemoryStream stream1 = new System.IO.MemoryStream();
+
+                                // Rows are typed as an interface, so each one is serialized with a
+                                // serializer for its actual type.
+                                XmlSerializer serializer1 = new XmlSerializer(item.GetType());
+
+                                serializer1.Serialize(stream1, item);
+
+                                byte[] itemarr = stream1.ToArray();
+
+                                s.Append(ASCIIEncoding.ASCII.GetString(itemarr));
+
+                            }
+
+                        );
+
+
+
+            byte[] arr = stream.ToArray();
+
+            // The documents are joined without a root element, so the text cannot be parsed as a
+            // single XML document.
+            return ASCIIEncoding.ASCII.GetString(arr) + s.ToString();
+
+        }
+    }
+
+}

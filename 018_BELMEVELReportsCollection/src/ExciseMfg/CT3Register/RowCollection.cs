@@ -1,0 +1,19 @@
+using System;
+
+namespace BELMEVEL.Reports.Collection.ExciseMfg.CT3Register{
+    /// <summary>
+    /// Prints one line per row; a null row throws.
+    /// </summary>
+    [Serializable]
+    public class RowCollection:MyCollection<Row>{
+		
+		
+		public override string ToString() {
+            System.Text.StringBuilder s = new System.Text.StringBuilder();
+            this.ForEach(delegate(Row item){
+					s.AppendLine(item.ToString());
+            });
+            return s.ToString();
+        }
+    }
+}

@@ -1,0 +1,54 @@
+using System;
+using System.Text;
+using System.Xml.Serialization;
+using System.Data;
+
+using BELMEVEL.Reports.Collection.Common;
+
+namespace BELMEVEL.Reports.Collection.ExciseTrading.ExciseTradingRG23D
+{
+    /// <summary>
+    /// RG23D excise trading rows. ToString returns the collection XML followed by one document per
+    /// MainRow.
+    /// </summary>
+    [Serializable]
+    public class MainRowCollection : MyCollection<MainRow>
+    {
+
+        #region "ToString"
+
+        public override string ToString()
+        {
+            System.IO.MemoryStream stream = new System.IO.MemoryStream();
+
+            XmlSerializer serializer = new XmlSerializer(this.GetType());
+
+            serializer.Serialize(stream, this);
+
+            StringBuilder s = new StringBuilder();
+
+            this.ForEach(
+                            delegate(MainRow item)
+                            {
+                                System.IO.MemoryStream rowStream = new System.IO.MemoryStream();
+
+                                // Uses item.GetType() rather than typeof(MainRow), so a subclass
+                                // row is written with its own fields.
+                                XmlSerializer rowSerializer = new XmlSerializer(item.GetType());
+
+                                rowSerializer.Serialize(rowStream, item);
+
+                                s.Append(ASCIIEncoding.ASCII.GetString(rowStream.ToArray()));
+                            }
+                        );
+
+            byte[] arr = stream.ToArray();
+
+            // The collection part comes before the row parts, and the ASCII decoding turns
+            // non-ASCII text into '?'.
+            return ASCIIEncoding.ASCII.GetString(arr) + s.ToString();
+        }
+        #endregion
+    }
+
+}

@@ -1,0 +1,80 @@
+using System;
+using System.Data;
+using System.Xml.Serialization;
+using System.Text;
+
+using BELMEVEL.Reports.Collection.Common;
+
+namespace BELMEVEL.Reports.Collection.ItemComparison
+{
+    /// <summary>
+    /// Item comparison data. ToString writes the whole object and then each row again as its own
+    /// XML document.
+    /// </summary>
+    [Serializable]
+    public class Data : IData 
+    {
+        #region "Members"
+        private RowCollection mRows = null;
+        #endregion
+
+        #region IData Members
+
+        public RowCollection Rows
+        {
+            get { return this.mRows; }
+            set { this.mRows = value; }
+        }
+
+        #endregion
+
+        #region "ToString"
+
+        public override string ToString()
+        {
+
+            System.IO.MemoryStream stream = new System.IO.MemoryStream();
+
+            XmlSerializer serializer = new XmlSerializer(this.GetType());
+
+            serializer.Serialize(stream, this);
+
+            StringBuilder s = new StringBuilder();
+
+            // Rows can be null, since the field starts as null; in that case only the object's own
+            // XML is returned.
+            if (this.mRows != null)
+            {
+                this.mRows.ForEach(
+
+                                delegate(IVoucherRow item)
+
+                                {
+                                    System.IO.MemoryStream stream1 = new System.IO.MemoryStream();
+
+                                    // The serializer is built from each row's runtime type because
+                                    // the items are typed as IVoucherRow.
+                                    XmlSerializer serializer1 = new XmlSerializer(item.GetType());
+
+                                    serializer1.Serialize(stream1, item);
+
+                                    byte[] itemarr = stream1.ToArray();
+
+                                    s.Append(ASCIIEncoding.ASCII.GetString(itemarr));
+
+                                }
+
+                            );
+            }
+
+            byte[] arr = stream.ToArray();
+
+            // Object XML first, then the row documents back to back, each with its own
+            // declaration. Non-ASCII text comes out as '?'.
+            return ASCIIEncoding.ASCII.GetString(arr) + s.ToString();
+
+        }
+        #endregion
+
+    }
+}

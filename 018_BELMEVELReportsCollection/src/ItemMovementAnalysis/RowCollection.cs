@@ -1,0 +1,25 @@
+using VSLL.Collections;
+
+namespace BELMEVEL.Reports.Collection.ItemMovementAnalysis
+{
+    /// <summary>
+    /// Defines a collection of Inventory Items.
+    /// </summary>
+    [System.Serializable()]
+    public class RowCollection : MyCollection<IRow>, IRowCollection
+    {
+        #region Overrides
+        /// <summary>
+        /// Lists the month-wise heading of each row, one per line; null rows are skipped.
+        /// </summary>
+        public override string ToString() {
+            System.Text.StringBuilder s = new System.Text.StringBuilder();
+            this.ForEach(delegate (IRow item) {
+              if(item != null)
+                s.AppendLine(item.MonthWiseHeading);
+            });
+            return s.ToString();
+        }
+        #endregion
+    }
+}

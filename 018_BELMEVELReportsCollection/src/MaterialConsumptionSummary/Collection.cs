@@ -1,0 +1,160 @@
+using System;
+using System.Text;
+using BELMEVEL.Common;
+
+namespace BELMEVEL.Reports.Collection.MaterialConsumptionSummary {
+    /// <summary>
+    /// Report payload with public fields rather than properties, so binary serialization includes
+    /// them by field name; renaming one breaks previously serialized data.
+    /// </summary>
+    [Serializable]
+    public class Data {
+        #region Public Variables
+
+        public RowCollection Rows;
+        public ColGroupCollection Totals;
+        public string JobProjectName;
+
+        #endregion Public Variables
+
+        public Data() {
+        }
+
+        /// <summary>
+        /// Delegates formatting to the shared visualizer instead of hand-listing fields, so new
+        /// fields appear without editing this method.
+        /// </summary>
+        public override string ToString() {
+            return BELMEVEL.Common.DebugVisualizer.ToString(this);
+        }
+    }
+
+    /// <summary>
+    /// A row can hold child rows and columns, forming a tree; nothing here guards against a row
+    /// containing itself, so recursive printing of such a cycle would not terminate.
+    /// </summary>
+    [Serializable]
+    public class Row {
+        #region Public Variables
+
+        public RowCollection Rows;
+        public ColGroupCollection Cols;
+        public ColGroup Col;
+        public string Particulars;
+
+        #endregion Public Variables
+
+        #region Properties
+
+        public string ID
+        {
+            get { return mID; }
+            set { mID = value; }
+        }
+
+        public string ColumnID
+        {
+            get { return mColumnID; }
+            set { mColumnID = value; }
+        }
+
+        public decimal OpeningValue
+        {
+            get { return mOpeningValue; }
+            set { mOpeningValue = value;  }
+        }
+
+        public decimal InwardValue
+        {
+            get { return mInwardValue; }
+            set { mInwardValue = value;  }
+        }
+ 
+        public decimal Consumption
+        {
+            get { return mConsumption; }
+            set { mConsumption = value; }
+        }
+
+        public decimal OtherTransfers
+        {
+            get { return mOtherTransfers; }
+            set { mOtherTransfers = value; }
+        }
+
+        public decimal ClosingValue
+        {
+            get { return mClosingValue; }
+            set { mClosingValue = value; }
+        }
+        #endregion Properties
+
+        /// <summary>
+        /// Backing fields sit after the properties; serialization uses these private names, not the
+        /// property names.
+        /// </summary>
+        private string mID;
+        private string mColumnID;
+        private decimal mOpeningValue;
+        private decimal mInwardValue;
+        private decimal mConsumption;
+        private decimal mOtherTransfers;
+        private decimal mClosingValue;
+
+
+        public Row() {
+        }
+
+        public override string ToString() {
+            return BELMEVEL.Common.DebugVisualizer.ToString(this);
+        }
+    }
+
+    /// <summary>
+    /// Child rows are appended back to back with no separator.
+    /// </summary>
+    [Serializable]
+    public class RowCollection : MyCollection<Row> {
+        public override string ToString() {
+            StringBuilder s = new StringBuilder();
+            s.Append("RowCollection { ");
+            ForEach(delegate(Row item) { s.Append(item.ToString()); });
+            s.Append(" }");
+            return s.ToString();
+        }
+    }
+    
+    /// <summary>
+    /// Per-column figures for a row; OpeningValue, InwardValue, Consumption, OtherTransfers and
+    /// ClosingValue are independent fields and no relation between them is enforced here.
+    /// </summary>
+    [Serializable]
+    public class ColGroup {
+        public string ColumnID;
+        public string ID;
+
+        public decimal OpeningValue;
+        public decimal InwardValue;
+        public decimal Consumption;
+        public decimal OtherTransfers;
+        public decimal ClosingValue;
+
+        public ColGroup() {
+        }
+
+        public override string ToString() {
+            return DebugVisualizer.ToString(this);
+        }
+    }
+
+    [Serializable]
+    public class ColGroupCollection : MyCollection<ColGroup> {
+        public override string ToString() {
+            StringBuilder s = new StringBuilder();
+            s.Append("ColGroupCollection { ");
+            ForEach(delegate(ColGroup item) { s.Append(item.ToString()); });
+            s.Append(" }");
+            return s.ToString();
+        }
+    }
+}

@@ -1,0 +1,20 @@
+using System;
+
+namespace BELMEVEL.Reports.Collection.MonthlyCashFlow
+{
+	#region Interface
+    /// <summary>
+    /// One period's cash inflow, outflow and net flow, bounded by RangeMin and RangeMax.
+    /// </summary>
+    public interface IMonthlyCashFlowRow
+    {
+        decimal Inflow { get; set; }
+        decimal NettFlow { get; set; }
+        decimal OutFlow { get; set; }
+        string Particulars { get; set; }
+        DateTime RangeMax { get; set; }
+        DateTime RangeMin { get; set; }
+        string ToString();
+    }
+	#endregion
+}

@@ -1,0 +1,24 @@
+using System.Text;
+namespace BELMEVEL.Reports.Collection.MonthlyFundFlow
+{
+    [System.SerializableAttribute()]
+    public class MonthlyFundFlowRowCollection : MyCollection<IMonthlyFundFlowRow>, IMonthlyFundFlowRowCollection
+    {
+        /// <summary>
+        /// Each row's own text is followed by a CRLF, so the result always ends in a line break,
+        /// and an empty collection gives an empty string.
+        /// </summary>
+        public override string ToString()
+        {
+            StringBuilder s = new StringBuilder();
+            this.ForEach(delegate(IMonthlyFundFlowRow item)
+            {
+                s.Append(item.ToString());
+                s.Append("\r\n");
+            });
+
+            return s.ToString();
+        }
+
+    }
+}

@@ -1,0 +1,66 @@
+using System;
+using System.Text;
+using System.Xml.Serialization;
+using System.Data;
+using BELMEVEL.Reports.Collection.Common;
+
+namespace BELMEVEL.Reports.Collection.MonthlySummary
+{
+    /// <summary>
+    /// Collection of monthly summary rows whose ToString gives the collection's own XML followed by
+    /// a separate XML document for each row.
+    /// </summary>
+    [Serializable]
+    public class MonthlyRowCollection : MyCollection<IMonthlyRow>, IMonthlyRowCollection
+    {
+        
+        #region "ToString"
+
+        public override string ToString()
+        {
+
+            System.IO.MemoryStream stream = new System.IO.MemoryStream();
+
+            XmlSerializer serializer = new XmlSerializer(this.GetType());
+
+            serializer.Serialize(stream, this);
+
+            StringBuilder s = new StringBuilder();
+
+
+            // Each item gets its own serializer built from its runtime type, because the element
+            // type is an interface.
+            this.ForEach(
+
+                            delegate(IMonthlyRow item)
+
+                            {
+
+                                System.IO.MemoryStream stream1 = new System.IO.MemoryStream();
+
+                                XmlSerializer serializer1 = new XmlSerializer(item.GetType());
+
+                                serializer1.Serialize(stream1, item);
+
+                                byte[] itemarr = stream1.ToArray();
+
+                                s.Append(ASCIIEncoding.ASCII.GetString(itemarr));
+
+                            }
+
+                        );
+
+
+
+            byte[] arr = stream.ToArray();
+
+            // The collection document comes first and the row documents follow, each with its own
+            // XML declaration, so the result is not a single well-formed document. An empty
+            // collection yields only the collection part.
+            return ASCIIEncoding.ASCII.GetString(arr) + s.ToString();
+
+        }
+        #endregion
+    }
+
+}

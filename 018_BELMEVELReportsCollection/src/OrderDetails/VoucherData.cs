@@ -1,0 +1,28 @@
+using System;
+
+namespace BELMEVEL.Reports.Collection.OrderDetails
+{
+    /// <summary>
+    /// Splits order vouchers into goods, cleared and outstanding lists. Each list is null until it
+    /// is assigned, so readers must check before iterating.
+    /// </summary>
+    [Serializable]
+    public class VoucherData : IVoucherData
+    {
+        VoucherRowCollection mOutstanding;
+        VoucherRowCollection mCleared;
+        VoucherRowCollection mGoods;
+
+        public VoucherData()
+        {
+        }
+
+        public VoucherRowCollection Goods { get; set; }
+        public VoucherRowCollection Cleared { get; set; }
+        public VoucherRowCollection Outstanding { get; set; }
+        public override string ToString()
+        {
+            return base.ToString();
+        }
+    }
+}

@@ -1,0 +1,24 @@
+using System;
+using System.Xml.Serialization;
+
+using Ind = Torvitor.Structure.V2.Interface.DataCollectionV2;
+
+namespace BELMEVEL.Reports.Collection.SalePending
+{
+	/// <summary>
+	/// Dump for diagnostics: the collection at level 0, then each detail row at level 1, in list
+	/// order.
+	/// </summary>
+	[ Serializable ]
+	public class DetailRowCollection: MyCollection <IDetailRow>, IDetailRowCollection
+	{
+		public override string ToString()
+		{
+			System.Text.StringBuilder s = new System.Text.StringBuilder();
+			Utility.Data.ToString(s, 0, this);
+			this.ForEach(delegate(IDetailRow item) {Utility.Data.ToString(s, 1, item);});
+			return s.ToString();
+
+		}
+	}
+}

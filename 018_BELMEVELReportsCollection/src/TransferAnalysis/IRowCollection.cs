@@ -1,0 +1,12 @@
+namespace BELMEVEL.Reports.Collection.TransferAnalysis {
+    using System.Collections;
+    using System.Collections.Generic;
+    using System.ComponentModel;
+
+    /// <summary>
+    /// The ITypedList implementation lets grids bind the transfer rows even when the list is empty.
+    /// </summary>
+    public interface IRowCollection : IMyCollection<IRow>, IList<IRow>, ICollection<IRow>, IEnumerable<IRow>, IEnumerable, ITypedList {
+        string ToString();
+    }
+}

@@ -1,0 +1,15 @@
+using System;
+using BELMEVEL.Util.Collection.WrappedList;
+using BELMEVEL.DataManager;
+
+namespace BELMEVEL.Reports.Collection.ValueAddedTaxReturn
+{
+    /// <summary>
+    /// Tax return report data; its only content is the row collection.
+    /// </summary>
+    public interface IData
+    {
+        IRowCollection Rows { get;set;}
+        String ToString();
+    }
+}

@@ -1,0 +1,14 @@
+using System;
+using BELMEVEL.DataManager;
+using BELMEVEL.Util.Collection.WrappedList;
+
+namespace BELMEVEL.Reports.Collection.ValueAddedTaxReturn
+{
+    /// <summary>
+    /// Row list for the tax return report, bound through the shared collection contract.
+    /// </summary>
+    public interface IRowCollection: IMyCollection<IRow>
+    {
+        String ToString();
+    }
+}

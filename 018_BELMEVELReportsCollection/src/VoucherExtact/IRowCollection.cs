@@ -1,0 +1,14 @@
+using System;
+using BELMEVEL.Util.Collection.WrappedList;
+using BELMEVEL.DataManager;
+
+namespace BELMEVEL.Reports.Collection.VoucherExtact
+{
+    /// <summary>
+    /// Row list for voucher extract details, bound through the shared collection contract.
+    /// </summary>
+    public interface IRowCollection: IMyCollection<IRow>
+    {
+        String ToString();
+    }
+}

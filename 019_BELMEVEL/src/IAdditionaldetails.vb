@@ -1,0 +1,9 @@
+Public Interface IAdditionalDetails
+    Inherits IGenericCollection(Of IAdditionalDetail)
+
+    ''' <summary>
+    ''' TotalAmount is read-only; it cannot be assigned through this interface.
+    ''' </summary>
+    ReadOnly Property TotalAmount() As Decimal
+
+End Interface

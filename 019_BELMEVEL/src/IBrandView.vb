@@ -1,0 +1,9 @@
+Public Interface IBrandView
+    Inherits IBaseMasterView
+
+    ''' <summary>
+    ''' Creates a new brand entity from this view.
+    ''' </summary>
+    Function CreateBrand() As IBrand
+
+End Interface

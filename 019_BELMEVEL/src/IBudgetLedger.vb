@@ -1,0 +1,15 @@
+Public Interface IBudgetLedger
+    Inherits IBaseChildEntity
+
+    ''' <summary>
+    ''' BudgetPeriodID is read-only here, so the period link cannot be changed through this
+    ''' interface.
+    ''' </summary>
+    ReadOnly Property BudgetPeriodID() As Integer
+    Property Ledger() As ILedger
+    Property BudgetCostCentre() As ICostCentre
+    Property IsTransaction() As Boolean
+    Property Amount() As Decimal
+    ReadOnly Property View() As IBudgetLedgerView
+
+End Interface

@@ -1,0 +1,9 @@
+Public Interface IBudgetView
+    Inherits IBaseMasterView
+
+    ''' <summary>
+    ''' Creates a new budget entity from this view.
+    ''' </summary>
+    Function CreateBudget() As IBudget
+
+End Interface

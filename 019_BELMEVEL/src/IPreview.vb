@@ -1,0 +1,6 @@
+''' <summary>
+''' Single-member hook for showing a preview.
+''' </summary>
+Public Interface IPreview
+    Sub Preview()
+End Interface

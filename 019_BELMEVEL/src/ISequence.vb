@@ -1,0 +1,43 @@
+''' <summary>
+''' Represents a sequence. A sequence is used to define stages of a process in a Bill of Materials.
+''' </summary>
+''' <remarks></remarks>
+Public Interface ISequence
+    Inherits IBaseMasterEntity
+#Region "Properties"
+    ''' <summary>
+    ''' Name is an Integer, so SaveAs also takes a number rather than text.
+    ''' </summary>
+    Property Name() As Integer
+    Property Description() As String
+    Property WorkCenter() As IWorkCenter
+    Property NoOfMachines() As Decimal
+    Property MachineTime() As Decimal
+    Property Machine() As IMachineDefinition
+    Property QueueTime() As Decimal
+    Property MoveTime() As Decimal
+    Property CycleTime() As Decimal
+    Property PercentNextStart() As Decimal
+    Property QuantityNextStart() As Decimal
+    ''' <summary>
+    ''' Both links point to other ISequence objects, so sequences can refer to one another.
+    ''' </summary>
+    Property ConcurrentSequence() As ISequence
+    Property NextRunSequence() As ISequence
+    ReadOnly Property RemoteID() As String
+#End Region
+
+#Region "View"
+    ReadOnly Property View() As ISequenceView
+#End Region
+
+#Region "Methods"
+    Sub SaveAs(ByVal newName As Integer)
+#End Region
+
+End Interface
+
+Public Interface ISequenceView
+    Inherits IBaseMasterView
+    Function CreateSequence() As ISequence
+End Interface

@@ -1,0 +1,8 @@
+''' <summary>
+''' A bare name holder with no master-entity base and no view.
+''' </summary>
+Public Interface ISerialNumber
+#Region "Properties"
+    Property Name() As String
+#End Region
+End Interface

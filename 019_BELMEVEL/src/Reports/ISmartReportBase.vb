@@ -1,0 +1,22 @@
+Imports System
+
+Namespace Reports
+''' <summary>
+''' Values are explicit and out of order, and 5 is unused. Sum is 0, so a new SummaryItem defaults
+''' to Sum, not None.
+''' </summary>
+Public Enum SummaryItemType
+    Average = 4
+    Count = 3
+    Max = 2
+    Min = 1
+    None = 6
+    Sum = 0
+End Enum
+Public Structure SummaryItem
+    Public FieldName As String
+    Public SummaryItemType As SummaryItemType
+    Public DisplayFormat As String
+End Structure
+
+End Namespace

@@ -1,0 +1,4 @@
+Partial Public Class VoucherClass
+    Inherits BaseChildEntity
+
+End Class
