@@ -1,0 +1,21 @@
+#!/usr/bin/env bash
+# Builds the whole solution, then runs every test assembly under Mono (inside Xvfb where
+# there is no display) and ends with the runner's summary: "N passed, N failed".
+set -euo pipefail
+cd "$(dirname "$0")"
+dotnet build Enterprise.sln -c Release -nologo -v q -clp:ErrorsOnly -m
+tests=$(ls tests/*/bin/Release/*.Tests.dll 2>/dev/null || true)
+if [ -z "$tests" ]; then echo "0 passed, 0 failed"; exit 1; fi
+runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
+export MONO_IOMAP=all
+run() { if [ -n "${DISPLAY:-}" ]; then "$@"; else xvfb-run -a -s "-screen 0 1280x1024x24" "$@"; fi; }
+status=0
+run mono "$runner" $tests -xml TestResults.xml -noshadow -parallel none || status=$?
+python3 - <<'PY'
+import xml.etree.ElementTree as E
+t = E.parse('TestResults.xml').getroot().findall('assembly')
+p = sum(int(a.get('passed', 0)) for a in t); f = sum(int(a.get('failed', 0)) for a in t)
+s = sum(int(a.get('skipped', 0)) for a in t)
+print(f"{p} passed, {f} failed" + (f", {s} skipped" if s else ""))
+PY
+exit $status
