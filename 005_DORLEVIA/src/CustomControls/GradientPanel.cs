@@ -5,7 +5,7 @@ using System.Windows.Forms;
 using Syncfusion.Drawing;
 using System.Drawing.Design;
 
-namespace CustomControls 
+namespace BELMEVEL.CustomControls
 {
 	public class GradientPanel : System.Windows.Forms.Panel 
 	{

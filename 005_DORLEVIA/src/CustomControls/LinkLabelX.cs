@@ -2,7 +2,7 @@ using System;
 using System.ComponentModel;
 using System.Windows.Forms;
 
-namespace CustomControls 
+namespace BELMEVEL.CustomControls
 {
 	public class LinkLabelX : System.Windows.Forms.LinkLabel 
 	{

@@ -2,7 +2,7 @@ using System.Drawing;
 using System.Drawing.Drawing2D;
 using System.Windows.Forms;
 
-namespace CustomControls 
+namespace BELMEVEL.CustomControls
 {
 	public class MoneyLabel : System.Windows.Forms.Label 
 	{

@@ -187,7 +187,7 @@ namespace DORLEVIA
 
         protected override void OnPaint(PaintEventArgs pevent)
         {
-            
+            base.OnPaint(pevent);
         }
 
 		// Private Methods (3) 

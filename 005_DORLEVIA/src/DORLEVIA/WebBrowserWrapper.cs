@@ -1,0 +1,11 @@
+using System.Windows.Forms;
+
+namespace DORLEVIA
+{
+	/// <summary>
+	/// Web browser control of the home page.
+	/// </summary>
+	public class WebBrowserWrapper : WebBrowser
+	{
+	}
+}
