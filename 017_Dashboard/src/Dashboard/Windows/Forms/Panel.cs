@@ -15,7 +15,9 @@ namespace Dashboard.Windows.Forms
 	{
 		Expanding     = 0,
 		Collapsing    = 1,
-		None      = 2
+		None      = 2,
+		Expanded      = 3,
+		Collapsed     = 4
 	}
 
 	public enum GradientDirectionStyle

@@ -22,6 +22,7 @@ namespace Dashboard.Windows.Forms
 		RectangleF bounds; // this is use internal, do not save it to the designer
 		int imageindex;
 		Font font;
+		Color backColor;
 
 		#region Constructors and Destructors
 
@@ -98,6 +99,16 @@ namespace Dashboard.Windows.Forms
 		{
 			get { return font; }
 			set { font = value; }
+		}
+
+		/// <summary>
+		/// Set by the box on every paint from the item's hover state.
+		/// </summary>
+		[Browsable(false)]
+		public Color BackColor
+		{
+			get { return backColor; }
+			set { backColor = value; }
 		}
 
 		[Category("Appearance")]

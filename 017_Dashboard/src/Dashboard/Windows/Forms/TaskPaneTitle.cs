@@ -1,6 +1,7 @@
 using System;
 using System.ComponentModel;
 using System.Drawing;
+using System.Drawing.Drawing2D;
 using System.Windows.Forms;
 
 namespace Dashboard.Windows.Forms
@@ -17,6 +18,9 @@ namespace Dashboard.Windows.Forms
 
 		private bool m_changecursor;
 		private bool m_IsHot;
+		private string m_title;
+		private Color m_startColor;
+		private Color m_endColor;
 		
 		public TaskPaneTitle()
 		{
@@ -91,6 +95,40 @@ namespace Dashboard.Windows.Forms
 			}
 		}
 		
+		/// <summary>
+		/// The box sets Title and the colours on every paint, so they repaint only on a change.
+		/// </summary>
+		public string Title
+		{
+			get { return m_title; }
+			set { if (m_title != value) { m_title = value; Invalidate(); } }
+		}
+
+		public Color StartColor
+		{
+			get { return m_startColor; }
+			set { if (m_startColor != value) { m_startColor = value; Invalidate(); } }
+		}
+
+		public Color EndColor
+		{
+			get { return m_endColor; }
+			set { if (m_endColor != value) { m_endColor = value; Invalidate(); } }
+		}
+
+		/// <summary>
+		/// A left-to-right gradient from StartColor to EndColor with Title over it; the Paint
+		/// handlers (the box's buttons) draw on top.
+		/// </summary>
+		protected override void OnPaint(PaintEventArgs e)
+		{
+			if (Width > 0 && Height > 0)
+				using (LinearGradientBrush brush = new LinearGradientBrush(ClientRectangle, m_startColor, m_endColor, LinearGradientMode.Horizontal))
+					e.Graphics.FillRectangle(brush, ClientRectangle);
+			TextRenderer.DrawText(e.Graphics, m_title, Font, ClientRectangle, ForeColor, TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis);
+			base.OnPaint(e);
+		}
+
 		protected override void OnMouseEnter(EventArgs e) 
 		{
 			base.OnMouseEnter(e);

@@ -111,6 +111,19 @@ namespace Dashboard.Windows.Forms
 				this.Invalidate();
 			}
 		}
+		[Category("Appearance")]
+		public bool ChangeForeColor { get; set; }
+
+		/// <summary>
+		/// The designer assigns Nothing, which leaves the box without data bindings.
+		/// </summary>
+		[Browsable(false)]
+		public new ControlBindingsCollection DataBindings
+		{
+			get { return base.DataBindings; }
+			set { if (value == null) base.DataBindings.Clear(); }
+		}
+
 		/// <summary>
 		/// Sets the control height to the expanded height, or to the title height when none is known.
 		/// </summary>

@@ -76,6 +76,8 @@ namespace Dashboard.Windows.Forms
 
 		private int animationStepNum;
 
+		private readonly System.Collections.ArrayList groups = new System.Collections.ArrayList();
+
 		public XPTaskBarBox()
 		{
 			// This call is required by the Windows.Forms Designer.
@@ -358,6 +360,15 @@ namespace Dashboard.Windows.Forms
 			{   
 				this.endColor = value;       
 			}
+		}
+
+		/// <summary>
+		/// The link groups the galleries load into the box (cleared and refilled on each load).
+		/// </summary>
+		[Browsable(false)]
+		public System.Collections.IList Groups
+		{
+			get { return this.groups; }
 		}
 
 		public string GUID

@@ -86,6 +86,20 @@ namespace Dashboard.Windows.Forms
 			}
 		}
 
+		/// <summary>
+		/// The title text of the box.
+		/// </summary>
+		public string Caption
+		{
+			get { return this.TitleText; }
+			set { this.TitleText = value; }
+		}
+
+		public Image ImageAdded { get; set; }
+		public Image ImageRemoved { get; set; }
+		public TaskItemOptions Options { get; set; }
+		public GroupStyle Style { get; set; }
+
 		[DesignerSerializationVisibility(DesignerSerializationVisibility.Content),
 		Description("The set of properties to be edited with CollectionEditor.")]
 		public TaskItemCollection TaskItems
@@ -231,8 +245,7 @@ namespace Dashboard.Windows.Forms
 		private void FireItemClick(TaskItem item)
 		{
 			if ( ItemClick != null )
-				ItemClick(this,
-					new ItemClickEventArgs(item));
+				ItemClick(this, item);
 		}
 
 		/// <summary>
@@ -246,7 +259,7 @@ namespace Dashboard.Windows.Forms
 
 			foreach (TaskItem item in this.someItemCollection.InnerArray)
 			{
-				if (item.Rectangle.Contains(e.X, e.Y))
+				if (item.Bounds.Contains(e.X, e.Y))
 				{
 					someItem = item;
 
@@ -295,8 +308,29 @@ namespace Dashboard.Windows.Forms
 			itemBackGroundBrush.Dispose ();
 		}
 
+		/// <summary>
+		/// Lays the item out as its row under the title (rows as high as the images) and draws
+		/// its image and text; the hovered item is underlined.
+		/// </summary>
 		private void DrawItem(Graphics g, TaskItem item, System.Drawing.Brush textBrush)
 		{
+			Size imageSize = imageList != null ? imageList.ImageSize : Size.Empty;
+			int rowHeight = Math.Max(imageSize.Height, Font.Height) + 4;
+			int top = taskPaneTitle1.Height + 4 + this.someItemCollection.InnerArray.IndexOf(item) * rowHeight;
+			item.Bounds = new RectangleF(4, top, ClientRectangle.Width - 8, rowHeight);
+
+			if (imageList != null && item.ImageIndex >= 0 && item.ImageIndex < imageList.Images.Count)
+				imageList.Draw(g, 8, top + 2, item.ImageIndex);
+
+			Font font = item.Font != null ? item.Font : this.Font;
+			RectangleF textRect = new RectangleF(12 + imageSize.Width, top, item.Bounds.Right - 12 - imageSize.Width, rowHeight);
+			using (Font textFont = new Font(font, object.ReferenceEquals(item, activeTaskItem) ? font.Style | FontStyle.Underline : font.Style))
+			using (StringFormat format = new StringFormat(StringFormatFlags.NoWrap))
+			{
+				format.LineAlignment = StringAlignment.Center;
+				format.Trimming = StringTrimming.EllipsisCharacter;
+				g.DrawString(item.Text, textFont, textBrush, textRect, format);
+			}
 		}
 
 		/// <summary>

@@ -9,7 +9,7 @@ namespace Syncfusion.Runtime.InteropServices
 	/// <summary>
 	/// The RECT is passed by reference, so native code can read and change the caller's struct.
 	/// </summary>
-	public delegate bool CallBack(int hwnd, ref NativeMethods.RECT lParam);
+	public delegate bool CallBack(int hwnd, ref XPExplorerBar.RECT lParam);
 
 	#endregion
 }

@@ -1,0 +1,10 @@
+namespace Dashboard.Windows.Forms
+{
+	/// <summary>
+	/// Options of the links of an XPTaskBarBoxItem.
+	/// </summary>
+	public enum TaskItemOptions
+	{
+		None
+	}
+}
