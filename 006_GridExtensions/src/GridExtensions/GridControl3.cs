@@ -5,7 +5,6 @@ using System.Windows.Forms;
 
 using Syncfusion.Windows.Forms;
 using Syncfusion.Windows.Forms.Grid;
-using Syncfusion.Windows.Forms.Tools;
 
 // Importing namespaces from grid extension project
 using GridExtensions;
@@ -262,6 +261,13 @@ namespace GridExtensions
 		{
 			get { return mHasError; }
 			set { mHasError = value; }
+		}
+
+		/// <summary>Marks the current cell as the one in error.</summary>
+		public void HighlightError()
+		{
+			if (CurrentCell.RowIndex > 0 && CurrentCell.ColIndex > 0)
+				this[CurrentCell.RowIndex, CurrentCell.ColIndex].BackColor = Color.MistyRose;
 		}
 
 		/// <summary>

@@ -3,7 +3,6 @@ using System.Collections;
 using System.Windows.Forms;
 using Syncfusion.Windows.Forms;
 using Syncfusion.Windows.Forms.Grid;
-using Syncfusion.Windows.Forms.Tools;
 
 // Importing namespaces from grid extension project
 using GridExtensions;
@@ -70,12 +69,6 @@ namespace GridExtensions
         }
 	}
 
-    /// <summary>
-    /// Not interchangeable with GridControl3.Formatting, since the same names carry different
-    /// numbers, e.g. Text is 11 here and 7 there.
-    /// </summary>
-    public enum Formatting { Currency = 0, CurrencyBold = 1, CurrencyBoldItalic = 2, Header = 3, HeaderItalic = 4, HeaderBold = 5, HeaderBoldItalic = 6, Number = 7, NumberBold = 8, Percentage = 9, PercentageItalic = 10, Text = 11, TextBold = 12, TextItalic = 13, TextBoldItalic = 14, CurrencyItalic = 15, CurrencyDrCr = 16, CurrencyDrCrBold = 17, CurrencyDrCrBoldItalic = 18, CurrencyDrCrItalic = 19 }
-
     #region Interface
     /// <summary>
     /// Export returns true on success and false otherwise.
@@ -89,5 +82,6 @@ namespace GridExtensions
 	{
 		bool HasError {get; set;}
 		string ErrorDescription {get; set;}
+		void HighlightError();
 	}
 }

@@ -2,7 +2,6 @@ using System;
 using System.Windows.Forms;
 using System.ComponentModel;
 using Syncfusion.Windows.Forms.Grid;
-using Syncfusion.Globalization;
 
 namespace GridExtensions
 {

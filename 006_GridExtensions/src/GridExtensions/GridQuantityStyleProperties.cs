@@ -1,7 +1,6 @@
 using System.Windows.Forms;
 using System.ComponentModel;
 using Syncfusion.Windows.Forms.Grid;
-using Syncfusion.Globalization;
 
 namespace GridExtensions
 {

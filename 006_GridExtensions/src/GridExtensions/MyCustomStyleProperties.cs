@@ -2,7 +2,6 @@ using System;
 using System.Windows.Forms;
 using System.ComponentModel;
 using Syncfusion.Windows.Forms.Grid;
-using Syncfusion.Globalization;
 using SmartTagLib;
 
 namespace GridExtensions
@@ -125,6 +124,39 @@ namespace GridExtensions
             get
             {
                 return false;
+            }
+        }
+
+        /// <summary>The cell's text as last saved through SetFormattedText.</summary>
+        [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), Browsable(false)]
+        public string Text
+        {
+            get
+            {
+                return (string)GetValue("Text");
+            }
+            set
+            {
+                this["Text"] = value;
+            }
+        }
+        public void SetFormattedText(string text)
+        {
+            Text = text;
+        }
+
+        /// <summary>Whether the cell may merge with equal neighbours.</summary>
+        [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), Browsable(false)]
+        public bool AllowMerge
+        {
+            get
+            {
+                object o = GetValue("AllowMerge");
+                return o != null && (bool)o;
+            }
+            set
+            {
+                this["AllowMerge"] = value;
             }
         }
 

@@ -4,7 +4,6 @@ using System.Globalization;
 
 using Syncfusion.Windows.Forms;
 using Syncfusion.Windows.Forms.Grid;
-using Syncfusion.Windows.Forms.Tools;
 
 using GridExtensions;
 

@@ -4,7 +4,6 @@ using System.Globalization;
 
 using Syncfusion.Windows.Forms;
 using Syncfusion.Windows.Forms.Grid;
-using Syncfusion.Windows.Forms.Tools;
 
 
 // Importing namespaces from grid extension project
@@ -18,7 +17,7 @@ namespace GridExtensions
     internal class TallyDateCellModel : GridTextBoxCellModel {
         protected TallyDateCellModel(SerializationInfo info, StreamingContext context) : base(null) { }
 
-		public TallyDateCellModel(GridModel grid) : base(null)
+		public TallyDateCellModel(GridModel grid) : base(grid)
 		{
             
 		}
@@ -65,7 +64,7 @@ namespace GridExtensions
             public int Year;
         }
 
-        public TallyDateCellRenderer(GridControlBase grid, GridCellModelBase cellModel) : base(null, null)
+        public TallyDateCellRenderer(GridControlBase grid, GridCellModelBase cellModel) : base(grid, cellModel)
 		{
 		}
 

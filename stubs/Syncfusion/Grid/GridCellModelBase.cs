@@ -1,0 +1,14 @@
+// Stand-in for Syncfusion.Windows.Forms.Grid.GridCellModelBase (Syncfusion Essential Grid is not
+// served): a cell type, which makes the renderer that shows and edits its cells.
+using System;
+
+namespace Syncfusion.Windows.Forms.Grid
+{
+    [Serializable]
+    public class GridCellModelBase
+    {
+        public GridCellModelBase(GridModel grid) { Model = grid; }
+        public GridModel Model { get; private set; }
+        public virtual GridCellRendererBase CreateRenderer(GridControlBase control) { return new GridCellRendererBase(control, this); }
+    }
+}

@@ -1,0 +1,9 @@
+// Stand-in for Syncfusion.Windows.Forms.Grid.GridControl (Syncfusion Essential Grid is not
+// served): the grid control the screens place on forms; all its work is in GridControlBase.
+namespace Syncfusion.Windows.Forms.Grid
+{
+    public class GridControl : GridControlBase
+    {
+        public GridControl() { }
+    }
+}

@@ -1,0 +1,15 @@
+// Stand-in for Syncfusion.Windows.Forms.Grid.GridRowColIndexChangedEventArgs (Syncfusion Essential Grid is not served).
+using System;
+using System.ComponentModel;
+using System.Drawing;
+using System.Windows.Forms;
+
+namespace Syncfusion.Windows.Forms.Grid
+{
+    public class GridRowColIndexChangedEventArgs : EventArgs
+    {
+        public GridRowColIndexChangedEventArgs(int oldIndex, int newIndex) { OldIndex = oldIndex; NewIndex = newIndex; }
+        public int OldIndex { get; private set; }
+        public int NewIndex { get; private set; }
+    }
+}

@@ -1,0 +1,100 @@
+// Stand-in for Syncfusion.Windows.Forms.Grid.GridStyleInfo (Syncfusion Essential Grid is not
+// served): the value and looks of one cell. A cell's style is stored by its GridModel, so
+// changes made through grid[r, c] stay and the grid repaints.
+using System;
+using System.Collections.Generic;
+using System.Drawing;
+
+namespace Syncfusion.Windows.Forms.Grid
+{
+    public enum GridHorizontalAlignment { General, Left, Center, Right }
+    public enum GridVerticalAlignment { Top, Middle, Bottom }
+    public enum GridValueType { Value, String, FormulaString }
+
+    public class GridStyleInfo
+    {
+        internal GridModel Owner;
+        private object cellValue;
+        private string formattedText;
+        private Color backColor = Color.Empty;
+        private Color textColor = Color.Empty;
+        private GridHorizontalAlignment horizontalAlignment;
+        private GridVerticalAlignment verticalAlignment;
+        private GridFontInfo font;
+        private GridBordersInfo borders;
+        private Dictionary<object, object> custom;
+
+        public GridStyleInfo() { }
+
+        internal void Changed() { if (Owner != null) Owner.OnChanged(); }
+
+        /// <summary>The cell's value; Text shows it as a string.</summary>
+        public object CellValue { get { return cellValue; } set { cellValue = value; formattedText = null; Changed(); } }
+        /// <summary>The same value under the name the screens use.</summary>
+        public object Value { get { return CellValue; } set { CellValue = value; } }
+        public string Text
+        {
+            get { return cellValue == null || cellValue is DBNull ? "" : Convert.ToString(cellValue); }
+            set { CellValue = value; }
+        }
+        /// <summary>The text as shown: Format applied to a numeric or date value.</summary>
+        public string FormattedText
+        {
+            get
+            {
+                if (formattedText != null) return formattedText;
+                if (!string.IsNullOrEmpty(Format) && cellValue is IFormattable) return ((IFormattable)cellValue).ToString(Format, null);
+                return Text;
+            }
+            set { cellValue = value; formattedText = null; Changed(); }
+        }
+        public Type CellValueType { get; set; }
+        public string CellType { get; set; }
+        public string Format { get; set; }
+        public object Tag { get; set; }
+        public bool Enabled { get; set; } = true;
+        public bool ReadOnly { get; set; }
+        public bool IsEmpty { get; set; } = true;
+        public GridValueType TextType { get; set; }
+        public GridRangeInfo Range { get; set; }
+        public GridBorder Border { get; set; }
+
+        public Color BackColor { get { return backColor; } set { backColor = value; IsEmpty = false; Changed(); } }
+        /// <summary>Painted like BackColor.</summary>
+        public Color BackgroundColor { get { return BackColor; } set { BackColor = value; } }
+        public Color TextColor { get { return textColor; } set { textColor = value; Changed(); } }
+        public Color ForeColor { get { return TextColor; } set { TextColor = value; } }
+        public GridHorizontalAlignment HorizontalAlignment { get { return horizontalAlignment; } set { horizontalAlignment = value; Changed(); } }
+        public GridVerticalAlignment VerticalAlignment { get { return verticalAlignment; } set { verticalAlignment = value; Changed(); } }
+
+        public GridFontInfo Font { get { return font ?? (font = new GridFontInfo(this)); } }
+        public bool HasFont { get { return font != null; } }
+        public GridBordersInfo Borders { get { return borders ?? (borders = new GridBordersInfo(this)); } }
+        public bool HasBorders { get { return borders != null; } }
+
+        internal Dictionary<object, object> CustomValues { get { return custom ?? (custom = new Dictionary<object, object>()); } }
+
+        /// <summary>The custom-properties object last attached to this style under that key.</summary>
+        public object GetCustomProperties(object key)
+        {
+            object o;
+            return key != null && CustomValues.TryGetValue(key, out o) ? o : null;
+        }
+
+        /// <summary>Copies every set value of another style into this one.</summary>
+        public void CopyFrom(GridStyleInfo other)
+        {
+            cellValue = other.cellValue; formattedText = other.formattedText;
+            backColor = other.backColor; textColor = other.textColor;
+            horizontalAlignment = other.horizontalAlignment; verticalAlignment = other.verticalAlignment;
+            CellValueType = other.CellValueType; CellType = other.CellType; Format = other.Format; Tag = other.Tag;
+            Enabled = other.Enabled; ReadOnly = other.ReadOnly; IsEmpty = other.IsEmpty; TextType = other.TextType; Border = other.Border;
+            if (other.font != null) Font.CopyFrom(other.font);
+            if (other.borders != null) { Borders.Left = other.borders.Left; Borders.Top = other.borders.Top; Borders.Right = other.borders.Right; Borders.Bottom = other.borders.Bottom; }
+            if (other.custom != null) custom = new Dictionary<object, object>(other.custom);
+            Changed();
+        }
+
+        public override string ToString() { return Text; }
+    }
+}
