@@ -78,7 +78,22 @@ namespace Syncfusion.Windows.Forms.Grid
 
         public int RowCount { get { return model.RowCount; } set { model.RowCount = value; } }
         public int ColCount { get { return model.ColCount; } set { model.ColCount = value; } }
-        public GridStyleInfo this[int rowIndex, int colIndex] { get { return model[rowIndex, colIndex]; } }
+        /// <summary>The cell's style; assigning a value (string, number) stores it as the cell's value,
+        /// assigning a style copies it into the cell.</summary>
+        public GridStyleInfo this[int rowIndex, int colIndex]
+        {
+            get { return model[rowIndex, colIndex]; }
+            set
+            {
+                if (value == null) model[rowIndex, colIndex].CellValue = null;
+                else if (value.ValueOnly) model[rowIndex, colIndex].CellValue = value.CellValue;
+                else model[rowIndex, colIndex].CopyFrom(value);
+            }
+        }
+        [Browsable(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+        public GridModelOptions Options { get { return model.Options; } }
+        /// <summary>The colour scheme (stored).</summary>
+        public Syncfusion.Windows.Forms.GridVisualStyles GridVisualStyles { get; set; }
         [Browsable(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
         public GridModelRowColSizes ColWidths { get { return model.ColWidths; } }
         [Browsable(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
@@ -366,7 +381,8 @@ namespace Syncfusion.Windows.Forms.Grid
                 GridSaveCellInfoEventArgs e = new GridSaveCellInfoEventArgs(cc.RowIndex, cc.ColIndex, s);
                 editing = false;
                 OnSaveCellInfo(e);
-                if (!e.Cancel && !e.Handled) model[cc.RowIndex, cc.ColIndex].CellValue = ConvertValue(s.Text, model[cc.RowIndex, cc.ColIndex].CellValueType);
+                if (e.Cancel) { editing = true; editBox.Focus(); return false; }
+                if (!e.Handled) model[cc.RowIndex, cc.ColIndex].CellValue = ConvertValue(s.Text, model[cc.RowIndex, cc.ColIndex].CellValueType);
                 OnCurrentCellAcceptedChanges(EventArgs.Empty);
             }
             editing = false;

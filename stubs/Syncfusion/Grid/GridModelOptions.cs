@@ -9,5 +9,8 @@ namespace Syncfusion.Windows.Forms.Grid
         public bool EnterKeyToTab { get; set; }
         public GridDirectionType EnterKeyDirection { get; set; } = GridDirectionType.Down;
         public bool WrapCellBehavior { get; set; }
+        public bool AllowInsertCols { get; set; } = true;
+        public bool AllowDeleteCols { get; set; } = true;
+        public bool RangeSelection { get; set; } = true;
     }
 }

@@ -7,7 +7,7 @@ using System.Windows.Forms;
 namespace Syncfusion.Windows.Forms.Grid
 {
     /// <summary>Raised when edited text is saved into a cell; Style holds what is saved, and the
-    /// grid stores it unless Handled or Cancel is set.</summary>
+    /// grid stores it unless Handled is set; Cancel keeps the cell in edit.</summary>
     public class GridSaveCellInfoEventArgs : GridCellEventArgs
     {
         public GridSaveCellInfoEventArgs(int rowIndex, int colIndex, GridStyleInfo style) : base(rowIndex, colIndex) { Style = style; }

@@ -96,5 +96,14 @@ namespace Syncfusion.Windows.Forms.Grid
         }
 
         public override string ToString() { return Text; }
+
+        internal bool ValueOnly;
+        /// <summary>A value put into a cell (grid[r, c] = value stores it as the cell's value).</summary>
+        public static implicit operator GridStyleInfo(string value) { return new GridStyleInfo { cellValue = value, ValueOnly = true }; }
+        public static implicit operator GridStyleInfo(decimal value) { return new GridStyleInfo { cellValue = value, ValueOnly = true }; }
+        public static implicit operator GridStyleInfo(int value) { return new GridStyleInfo { cellValue = value, ValueOnly = true }; }
+        public static implicit operator GridStyleInfo(double value) { return new GridStyleInfo { cellValue = value, ValueOnly = true }; }
+        /// <summary>A cell read as its text.</summary>
+        public static implicit operator string(GridStyleInfo style) { return style == null ? null : style.Text; }
     }
 }
