@@ -14,8 +14,11 @@ namespace GridExtensions
 		public static char Horz;
 		public static char None;
 
+		/// <summary>True draws column and header lines in text exports ('|' and '-'), false none.</summary>
 		public static void EnableBorders(bool b)
 		{
+			Vert = b ? '|' : None;
+			Horz = b ? '-' : None;
 		}
 	}
 }

@@ -1,6 +1,7 @@
 using System;
 using System.Data;
 using System.Globalization;
+using System.Text.RegularExpressions;
 
 using Syncfusion.Windows.Forms;
 using Syncfusion.Windows.Forms.Grid;
@@ -39,18 +40,34 @@ namespace GridExtensions
 		{
 		}
 
+        /// <summary>Parses a quantity such as "10 Nos." or "2 Box 24 Nos" against the unit
+        /// conversion table (symbolFrom, rate, symbol, scale) and fills baseQuantity,
+        /// FormattedQuantity and symbol. False when the text or a unit is not recognised.</summary>
         public bool Validate(string text, DataTable conversionTable)
         {
-            return true;
+            dt = conversionTable;
+            input = text;
+            return ConvertQuantity();
         }
 
+        /// <summary>Accepts "value unit", "value unit value2 unit2" and "unit value" (Rs. 18).</summary>
         private bool ValidateInternal(string text)
 		{
-			return true;
+			input = text == null ? "" : text.Trim();
+			return IsValid("^" + _value + @"\s*" + _unit + @"\.?\s*" + _value2 + @"\s*" + _unit2 + @"\.?$")
+				|| IsValid("^" + _value + @"\s*" + _unit + @"\.?$")
+				|| IsValid("^" + _unit + @"\.?\s*" + _value + @"\.?$");
 		}
 
 		bool IsValid(string pattern)
 		{
+			Match m = Regex.Match(input, pattern);
+			if (!m.Success)
+				return false;
+			quantity = decimal.Parse(m.Groups["value"].Value, CultureInfo.InvariantCulture);
+			unit = m.Groups["unit"].Value;
+			unit2 = m.Groups["unit2"].Success ? m.Groups["unit2"].Value : "";
+			quantity2 = m.Groups["value2"].Success ? decimal.Parse(m.Groups["value2"].Value, CultureInfo.InvariantCulture) : 0;
 			return true;
 		}
 
@@ -147,7 +164,7 @@ namespace GridExtensions
 
 		string FormatAmount(decimal Value, int decimalPlaces)
 		{
-            return "";
+            return Value.ToString("N" + decimalPlaces, CultureInfo.CurrentCulture);
         }
 	}
 }

@@ -61,34 +61,118 @@ namespace GridExtensions
             return CreateHeader(TotalPageWidth);
         }
 
+        /// <summary>The report heading lines (company, address, title, sub-title, date range; the
+        /// ReportHeader texts that are set), each centred in TotalPageWidth characters.</summary>
         public List<string> CreateHeader(int TotalPageWidth)
         {
-            return new List<string>();
+            List<string> lines = new List<string>();
+            foreach (string text in new string[] { ReportHeader.CompanyName, ReportHeader.MailingAddress, ReportHeader.ReportTitle, ReportHeader.SubTitle, ReportHeader.DateRange })
+            {
+                if (string.IsNullOrEmpty(text))
+                    continue;
+                int pad = (TotalPageWidth - text.Length) / 2;
+                lines.Add(pad > 0 ? new string(' ', pad) + text : text);
+            }
+            return lines;
         }
 
         public string CreateHeader(StringBuilder s, int TotalPageWidth)
         {
-            return "";
+            foreach (string line in CreateHeader(TotalPageWidth))
+                s.AppendLine(line);
+            s.AppendLine();
+            return s.ToString();
         }
 
+        /// <summary>The grid as text: the header row and every row of cells, visible columns
+        /// only, each column as wide as its longest text (widths receives them), columns
+        /// parted by Border.Vert and the header underlined with Border.Horz where set.</summary>
 		public string TextForPrinting(ref ArrayList widths)
 		{
-            return "";
+            widths = new ArrayList();
+            colwidth = widths;
+            List<int> cols = new List<int>();
+            for (col = 1; col <= grd.ColCount; col++)
+            {
+                if (grd.Cols[col].Hidden || grd.ColWidths[col] <= 0)
+                    continue;
+                int w = 0;
+                for (row = 0; row <= grd.RowCount; row++)
+                    w = System.Math.Max(w, grd[row, col].FormattedText.Length);
+                cols.Add(col);
+                widths.Add(w);
+            }
+
+            sbText = new StringBuilder();
+            TotalPageWidth = 0;
+            for (row = grd.Rows[0].Hidden ? 1 : 0; row <= grd.RowCount; row++)
+            {
+                if (row > 0 && grd.Rows[row].Hidden)
+                    continue;
+                s = new StringBuilder();
+                for (i = 0; i < cols.Count; i++)
+                {
+                    if (i > 0)
+                        s.Append(Border.Vert != '\0' ? Border.Vert : ' ');
+                    style = grd[row, cols[i]];
+                    s.Append(HorizontalAlignText(style, (int)widths[i]));
+                }
+                buffer = s.ToString().TrimEnd();
+                TotalPageWidth = System.Math.Max(TotalPageWidth, s.Length);
+                sbText.AppendLine(buffer);
+                if (row == 0 && Border.Horz != '\0')
+                    sbText.AppendLine(new string(Border.Horz, s.Length));
+            }
+            return sbText.ToString();
 		}
 
 		private string TextGeneration(string filename,bool isheader)
 		{
-			return "";
+            ArrayList widths = null;
+            string body = TextForPrinting(ref widths);
+            sbBorder = new StringBuilder();
+            if (isheader)
+                CreateHeader(sbBorder, TotalPageWidth);
+            sbBorder.Append(body);
+            if (!string.IsNullOrEmpty(filename))
+                System.IO.File.WriteAllText(filename, sbBorder.ToString());
+			return sbBorder.ToString();
 		}
 
+        /// <summary>The cell's text fitted into width characters: right-aligned for Right (and
+        /// numbers under General), centred for Center, else left-aligned.</summary>
 		public string HorizontalAlignText(GridStyleInfo style, int width)
 		{
-            return "";
+            string text = style.FormattedText;
+            if (text.Length >= width)
+                return text.Substring(0, width);
+            GridHorizontalAlignment align = style.HorizontalAlignment;
+            decimal number;
+            if (align == GridHorizontalAlignment.General && !(style.CellValue is string) && decimal.TryParse(text, out number))
+                align = GridHorizontalAlignment.Right;
+            if (align == GridHorizontalAlignment.Right)
+                return text.PadLeft(width);
+            if (align == GridHorizontalAlignment.Center)
+                return text.PadLeft(text.Length + (width - text.Length) / 2).PadRight(width);
+            return text.PadRight(width);
 		}
 
+        /// <summary>Writes the heading and the grid text to filename.</summary>
 		public bool Export(string filename)
 		{
-			return false;
+            try
+            {
+                TextGeneration(filename, true);
+                return true;
+            }
+            catch (System.IO.IOException)
+            {
+                return false;
+            }
+            catch (System.UnauthorizedAccessException)
+            {
+                return false;
+            }
 		}
 	}
 }
