@@ -104,6 +104,9 @@ namespace Syncfusion.Windows.Forms.Grid
         public GridModelRowColOperations Rows { get { return model.Rows; } }
         [Browsable(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
         public GridModelRowColOperations Cols { get { return model.Cols; } }
+        /// <summary>Named styles rows and cells can take (see GridBaseStylesMap).</summary>
+        [Browsable(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+        public GridBaseStylesMap BaseStylesMap { get; } = new GridBaseStylesMap();
         public Color GridLineColor { get { return gridLineColor; } set { gridLineColor = value; Invalidate(); } }
 
         public virtual void Initialize() { }

@@ -43,6 +43,14 @@ namespace Syncfusion.Windows.Forms.Grid
         }
 
         internal void CopyFrom(GridFontInfo o) { name = o.name; size = o.size; bold = o.bold; italic = o.italic; underline = o.underline; }
+        internal void MergeFrom(GridFontInfo o)
+        {
+            if (o.name != null) name = o.name;
+            if (o.size > 0) size = o.size;
+            if (o.bold.HasValue) bold = o.bold;
+            if (o.italic.HasValue) italic = o.italic;
+            if (o.underline.HasValue) underline = o.underline;
+        }
 
         private static class Control { public static Font DefaultFont { get { return System.Windows.Forms.Control.DefaultFont; } } }
     }

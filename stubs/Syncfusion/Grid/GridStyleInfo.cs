@@ -95,6 +95,24 @@ namespace Syncfusion.Windows.Forms.Grid
             Changed();
         }
 
+        /// <summary>Takes the looks (colours, alignment, font, borders) another style sets, keeping the value.</summary>
+        public void MergeLooks(GridStyleInfo other)
+        {
+            if (!other.backColor.IsEmpty) backColor = other.backColor;
+            if (!other.textColor.IsEmpty) textColor = other.textColor;
+            if (other.horizontalAlignment != GridHorizontalAlignment.General) horizontalAlignment = other.horizontalAlignment;
+            if (other.verticalAlignment != GridVerticalAlignment.Top) verticalAlignment = other.verticalAlignment;
+            if (other.font != null) Font.MergeFrom(other.font);
+            if (other.borders != null)
+            {
+                if (other.borders.Left != null) Borders.Left = other.borders.Left;
+                if (other.borders.Top != null) Borders.Top = other.borders.Top;
+                if (other.borders.Right != null) Borders.Right = other.borders.Right;
+                if (other.borders.Bottom != null) Borders.Bottom = other.borders.Bottom;
+            }
+            Changed();
+        }
+
         public override string ToString() { return Text; }
 
         internal bool ValueOnly;
