@@ -13,7 +13,7 @@ namespace GridExtensions
             get { return lockCols; }
             set { lockCols = value; for (int c = 1; c <= grid.ColCount; c++) grid.Cols[c].AllowEdit = c > value; }
         }
-        public bool UseItemBatchNo { get; set; }
+        public BatchOption UseItemBatchNo { get; set; }
         public bool LedgerCostCenterGrouped { get; set; }
         public bool AllowMessageNotification { get; set; }
     }
