@@ -70,6 +70,14 @@ namespace Syncfusion.Windows.Forms.Grid
             }
         }
 
+        /// <summary>Inserts one empty row (column) before 'at'.</summary>
+        public void Insert(int at) { InsertRange(at, 1); }
+        /// <summary>Removes count rows (columns) from 'at' on.</summary>
+        public void Remove(int at, int count, bool activate) { RemoveRange(at, at + count - 1); }
+        public void Remove(int at) { RemoveRange(at, at); }
+        /// <summary>Empty rows kept above the captions (stored).</summary>
+        public int CaptionHeaderSpaceCount { get; set; }
+
         public IEnumerator GetEnumerator() { for (int i = 1; i <= Count; i++) yield return i; }
     }
 }

@@ -44,5 +44,7 @@ namespace Syncfusion.Windows.Forms.Grid
         /// <summary>The pick list offered in the column.</summary>
         public StringCollection LookUp { get; } = new StringCollection();
         public object Tag { get; set; }
+        /// <summary>The cells of this row, by column.</summary>
+        public GridRowCells Cells { get { return new GridRowCells(model, Index); } }
     }
 }
