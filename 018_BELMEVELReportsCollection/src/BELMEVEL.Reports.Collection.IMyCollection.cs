@@ -9,5 +9,6 @@ namespace BELMEVEL.Reports.Collection
     public interface IMyCollection<T> : IList<T>, ITypedList
     {
         void AddRange(IEnumerable<T> collection);
+        void ForEach(System.Action<T> action);
     }
 }

@@ -1,6 +1,5 @@
 using System;
 
-using BELMEVEL.Reports.Collection.Mi;
 
 namespace BELMEVEL.Reports.Collection.AgeingAnalysis
 {

@@ -1,7 +1,5 @@
 using System;
-using TPPIAPI.Definition;
 using BELMEVEL.Reports.Collection.VoucherExtact;
-using Love.Object.Common;
 
 namespace BELMEVEL.Reports.Collection.BalanceSheet
 {

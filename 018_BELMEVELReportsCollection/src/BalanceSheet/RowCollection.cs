@@ -1,11 +1,7 @@
 using System;
 using System.Text;
-using TPPIAPI.Definition;
-using System.Wrapper;
-using Love.Reporting.Core.Variable;
 using System.Xml.Serialization;
 using BELMEVEL.Reports.Collection.VoucherExtact;
-using TPPIAPI;
 
 namespace BELMEVEL.Reports.Collection.BalanceSheet
 {

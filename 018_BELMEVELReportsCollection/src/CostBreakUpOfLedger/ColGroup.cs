@@ -1,5 +1,4 @@
 using System;
-using TPPIAPI = BELMEVEL.IAPI;
 
 namespace BELMEVEL.Reports.Collection.CostBreakUpOfLedger
 {

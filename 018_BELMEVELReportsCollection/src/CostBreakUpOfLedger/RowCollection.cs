@@ -4,7 +4,6 @@ using System.Xml.Serialization;
 using System.Data;
 
 
-using BELMEVEL.Reports.Collection.Common;
 
 namespace BELMEVEL.Reports.Collection.CostBreakUpOfLedger
 {

@@ -1,5 +1,4 @@
 using System;
-using BELMEVEL.Base;
 
 namespace BELMEVEL.Reports.Collection.DayBook
 {

@@ -2,7 +2,6 @@ using System;
 using System.Data;
 using System.Xml.Serialization;
 
-using BELMEVEL.Reports.Collection.Common;
 using System.Text;
 
 namespace BELMEVEL.Reports.Collection.DayBook

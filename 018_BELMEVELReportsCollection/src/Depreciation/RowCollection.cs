@@ -4,9 +4,6 @@ using System.Xml.Xsl;
 using System.Xml.Schema;
 using System.Xml.Serialization;
 using System.Runtime.Remoting;
-using AncillaryLib;
-using BELMEVEL.BusinessLayerInterface;
-using BELMEVEL.Collection;
 
 namespace BELMEVEL.Reports.Collection.Depreciation
 {

@@ -1,7 +1,5 @@
 using System;
 using System.Text;
-using Calculations;
-using vl = Venus.Library;
 using DRADEREL;
 
 namespace BELMEVEL.Reports.Collection.GhanaVATAnalysis

@@ -1,7 +1,6 @@
 namespace BELMEVEL.Reports.Collection.Interest
 {
   using System;
-  using BELMEVEL.Extensions;
 
   /// <summary>
   /// Summary description for InterestRow.

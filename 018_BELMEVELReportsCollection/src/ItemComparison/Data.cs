@@ -3,7 +3,6 @@ using System.Data;
 using System.Xml.Serialization;
 using System.Text;
 
-using BELMEVEL.Reports.Collection.Common;
 
 namespace BELMEVEL.Reports.Collection.ItemComparison
 {

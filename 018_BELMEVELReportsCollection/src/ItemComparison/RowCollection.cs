@@ -1,6 +1,5 @@
 using System;
 using System.Text;
-using vl = Venus.Library;
 
 namespace BELMEVEL.Reports.Collection.ItemComparison
 {

@@ -1,7 +1,6 @@
 using System;
 using System.Text;
 using System.Xml.Serialization;
-using Love.Object.Common;
 
 namespace BELMEVEL.Reports.Collection.LetterOfCredit
 {

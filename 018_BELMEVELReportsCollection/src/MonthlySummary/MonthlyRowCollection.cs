@@ -2,7 +2,6 @@ using System;
 using System.Text;
 using System.Xml.Serialization;
 using System.Data;
-using BELMEVEL.Reports.Collection.Common;
 
 namespace BELMEVEL.Reports.Collection.MonthlySummary
 {

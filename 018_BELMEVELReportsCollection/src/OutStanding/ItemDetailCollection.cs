@@ -3,7 +3,6 @@
 using System;
 using System.Text;
 using System.ComponentModel;
-using Utils;
 
 #endregion
 

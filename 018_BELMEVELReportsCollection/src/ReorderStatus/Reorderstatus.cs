@@ -3,8 +3,6 @@
 using System;
 using System.Text;
 using System.ComponentModel;
-using Utils;
-using VBCommon;
 #endregion
 
 namespace BELMEVEL.Reports.Collection.ReorderStatus

@@ -1,5 +1,4 @@
 using System;
-using vl = Venus.Library;
 using System.Text;
 
 namespace BELMEVEL.Reports.Collection.SalePending

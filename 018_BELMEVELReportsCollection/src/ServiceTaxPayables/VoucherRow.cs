@@ -1,8 +1,6 @@
 namespace BELMEVEL.Reports.Collection.ServiceTaxPayables
 {
   using System;
-  using BELMEVEL.Extensions;
-  using BELMEVEL.ReportAPI;
 
   /// <summary>
   /// Row representing Voucher

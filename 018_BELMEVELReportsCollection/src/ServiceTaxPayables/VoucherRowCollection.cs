@@ -1,4 +1,3 @@
-using VSLL.Collections;
 
 namespace BELMEVEL.Reports.Collection.ServiceTaxPayables
 {

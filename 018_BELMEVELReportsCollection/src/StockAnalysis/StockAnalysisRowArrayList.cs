@@ -1,6 +1,5 @@
 using System;
 using System.Text;
-using BELMEVEL.Base;
 
 namespace BELMEVEL.Reports.Collection.StockAnalysis
 {
@@ -8,7 +7,7 @@ namespace BELMEVEL.Reports.Collection.StockAnalysis
 	/// This class represents the Stock Analysis Rows as a Collection
 	/// </summary>
 	[Serializable]
-	public class StockAnalysisRowArrayList : MyCollection<IStockAnalysisRow>, BELMEVEL.TYPES.IStockAnalysisRowArrayList
+	public class StockAnalysisRowArrayList : MyCollection<IStockAnalysisRow>, IStockAnalysisRowArrayList
 	{
 		/// <summary>
 		/// Concatenates the rows' own text in collection order with no separator, so empty yields

@@ -2,7 +2,6 @@ using System;
 using System.IO;
 using System.Xml.Serialization;
 
-using Ind = Torvitor.Structure.V2.Interface.DataCollectionV2;
 
 namespace BELMEVEL.Reports.Collection.StockVouchers
 {

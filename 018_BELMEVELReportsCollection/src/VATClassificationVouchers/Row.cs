@@ -6,7 +6,7 @@ namespace BELMEVEL.Reports.Collection.VATClassificationVouchers {
 	/// null until assigned.
 	/// </summary>
 	[Serializable]
-	public class Row : Collection.IRow, IComparable {
+	public class Row : IRow, IComparable {
 		#region Members
 		private decimal mCrAmount = decimal.Zero;
 		private decimal mDrAmount = decimal.Zero;

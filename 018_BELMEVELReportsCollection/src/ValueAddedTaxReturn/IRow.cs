@@ -1,6 +1,4 @@
 using System;
-using BELMEVEL.Util.Collection.WrappedList;
-using BELMEVEL.DataManager;
 
 namespace BELMEVEL.Reports.Collection.ValueAddedTaxReturn
 {

@@ -1,6 +1,4 @@
 using System;
-using BELMEVEL.DataManager;
-using BELMEVEL.Util.Collection.WrappedList;
 
 namespace BELMEVEL.Reports.Collection.ValueAddedTaxReturn
 {

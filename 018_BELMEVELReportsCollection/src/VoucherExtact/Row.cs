@@ -1,6 +1,4 @@
 using System;
-using TPPIAPI.Definition;
-using Love.Object.Common;
 
 namespace BELMEVEL.Reports.Collection.VoucherExtact
 {

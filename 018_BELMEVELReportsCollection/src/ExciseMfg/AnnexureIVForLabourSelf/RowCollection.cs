@@ -1,7 +1,6 @@
 using System;
 using System.Xml.Serialization;
 
-using Ind = Torvitor.Structure.V2.Interface.DataCollectionV2;
 
 namespace BELMEVEL.Reports.Collection.ExciseMfg.AnnexureIVForLabourSelf
 {

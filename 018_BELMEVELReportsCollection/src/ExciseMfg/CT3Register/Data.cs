@@ -1,7 +1,6 @@
 using System;
 using DRADEREL;
 using System.Text;
-using BELMEVEL.Base;
 
 namespace BELMEVEL.Reports.Collection.ExciseMfg.CT3Register
 {

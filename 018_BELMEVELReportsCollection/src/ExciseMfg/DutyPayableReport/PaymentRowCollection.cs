@@ -1,7 +1,6 @@
 using System;
 using System.Text;
 
-using TPPIAPI = BELMEVEL.IAPI;
 
 namespace BELMEVEL.Reports.Collection.ExciseMfg.DutyPayableReport
 {

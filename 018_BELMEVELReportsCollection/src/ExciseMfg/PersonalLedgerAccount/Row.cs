@@ -1,8 +1,5 @@
 using System;
 using System.ComponentModel;
-using Voucher = BELMEVEL.Reports.Collection.Voucher;
-using LedgersDetails = BELMEVEL.Reports.Collection.PersonalLedgerAccount.LedgersDetails;
-using MyCollection = BELMEVEL.Reports.Collection.DataCollection;
 
 namespace BELMEVEL.Reports.Collection.ExciseMfg.PersonalLedgerAccount {
 	/// <summary>

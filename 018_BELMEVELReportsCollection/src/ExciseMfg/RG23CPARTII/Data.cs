@@ -3,7 +3,6 @@ using System.Text;
 using System.Xml.Serialization;
 using System.Data;
 
-using BELMEVEL.Reports.Collection.Common;
 
 namespace BELMEVEL.Reports.Collection.ExciseMfg.RG23CPARTII
 {

@@ -1,6 +1,5 @@
 using System;
 
-using vl = Venus.Library;
 
 
 namespace BELMEVEL.Reports.Collection.ExciseMfg.RG23CPARTII

@@ -1,6 +1,5 @@
 using System;
 using System.Text;
-using TPPIAPI = BELMEVEL.IAPI;
 
 
 namespace BELMEVEL.Reports.Collection.ExciseMfg.RG23CPart1

@@ -1,5 +1,4 @@
 using System;
-using vl = Venus.Library;
 
 namespace BELMEVEL.Reports.Collection.ExciseMfg.RG_I
 {

@@ -1,6 +1,5 @@
 using System;
 
-using TPPIAPI = BELMEVEL.IAPI;
 
 
 namespace BELMEVEL.Reports.Collection.ExciseMfg.RG_I

@@ -1,7 +1,4 @@
 using System;
-using Voucher = BELMEVEL.Reports.Collection.Voucher;
-using LedgersDetails = BELMEVEL.Reports.Collection.PersonalLedgerAccount.LedgersDetails;
-using MyCollection = BELMEVEL.Reports.Collection.DataCollection;
 
 namespace BELMEVEL.Reports.Collection.ExciseMfg.TR6Challan {
 	/// <summary>

@@ -1,6 +1,5 @@
 using System;
 
-using TPPIAPI = BELMEVEL.IAPI;
 
 namespace BELMEVEL.Reports.Collection.ExciseTrading.ExciseTradingRG23D
 {

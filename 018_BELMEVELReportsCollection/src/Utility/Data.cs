@@ -1,0 +1,19 @@
+using System.Text;
+
+namespace BELMEVEL.Reports.Collection.Utility
+{
+    /// <summary>
+    /// Diagnostic dumps of report collections: one line per object, indented by its level.
+    /// </summary>
+    public static class Data
+    {
+        /// <summary>
+        /// Appends a new line, level tabs and the object's fields and properties. It never calls
+        /// the object's own ToString, so a collection can dump itself from its ToString.
+        /// </summary>
+        public static void ToString(StringBuilder s, int level, object item)
+        {
+            s.Append('\n').Append('\t', level).Append(BELMEVEL.Common.DebugVisualizer.ToString(item));
+        }
+    }
+}
