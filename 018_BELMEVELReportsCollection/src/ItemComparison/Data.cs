@@ -46,13 +46,13 @@ namespace BELMEVEL.Reports.Collection.ItemComparison
             {
                 this.mRows.ForEach(
 
-                                delegate(IVoucherRow item)
+                                delegate(IRow item)
 
                                 {
                                     System.IO.MemoryStream stream1 = new System.IO.MemoryStream();
 
                                     // The serializer is built from each row's runtime type because
-                                    // the items are typed as IVoucherRow.
+                                    // the items are typed as IRow.
                                     XmlSerializer serializer1 = new XmlSerializer(item.GetType());
 
                                     serializer1.Serialize(stream1, item);

@@ -9,13 +9,13 @@ namespace BELMEVEL.Reports.Collection.ItemMovementAnalysis
     {
         #region Overrides
         /// <summary>
-        /// Lists the month-wise heading of each row, one per line; null rows are skipped.
+        /// Lists the name of each row, one per line; null rows are skipped.
         /// </summary>
         public override string ToString() {
             System.Text.StringBuilder s = new System.Text.StringBuilder();
             this.ForEach(delegate (IRow item) {
               if(item != null)
-                s.AppendLine(item.MonthWiseHeading);
+                s.AppendLine(item.Name);
             });
             return s.ToString();
         }

@@ -20,10 +20,10 @@ namespace BELMEVEL.Reports.Collection.MonthlyFundFlowData
         public override string ToString()
         {
             StringBuilder s = new StringBuilder();
-            s.Append(mLeft.Name);
-            s.Append(mLeft.Amount);
-            s.Append(mRight.Name);
-            s.Append(mRight.Amount);
+            s.Append(mLeft.columnName);
+            s.Append(mLeft.Total);
+            s.Append(mRight.columnName);
+            s.Append(mRight.Total);
             return s.ToString();
         }
     } 

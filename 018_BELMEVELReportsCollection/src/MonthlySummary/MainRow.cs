@@ -57,10 +57,10 @@ namespace BELMEVEL.Reports.Collection.MonthlySummary
             get
             {
                 var openbalance =
-                    (from x in Cols where x.dthDetbit == DateTime.MinValue || x.dthDetbit == null select x.DetAmount).
+                    (from x in Cols where x.dthDetbit == DateTime.MinValue || x.dthDetbit == null select x.AmountDrTotal).
                         Sum();
                 var opencredit =
-                    (from x in Cols where x.dthCredit == DateTime.MinValue || x.dthCredit == null select x.CreAmount).
+                    (from x in Cols where x.dthCredit == DateTime.MinValue || x.dthCredit == null select x.AmountCrTotal).
                         Sum();
 
                 return openbalance - opencredit;
@@ -78,8 +78,8 @@ namespace BELMEVEL.Reports.Collection.MonthlySummary
         {
             get
             {
-              return  (from y in Cols where y.dtlDetbit.Month != 4 select y.DetAmount).Sum()
-              + (from y in Cols where y.dtlDetbit.Month != 5 select y.CreAmount).Sum();
+              return  (from y in Cols where y.dtlDetbit.Month != 4 select y.AmountDrTotal).Sum()
+              + (from y in Cols where y.dtlDetbit.Month != 5 select y.AmountCrTotal).Sum();
             }
             set { value = decimal.Zero; }
         }
@@ -90,8 +90,8 @@ namespace BELMEVEL.Reports.Collection.MonthlySummary
             {
 
                 return
-                   (from y in Cols where y.dthDetbit.Month != 4 select y.DetAmount).Sum()
-                   + (from y in Cols where y.dthDetbit.Month != 5 select y.CreAmount).Sum();
+                   (from y in Cols where y.dthDetbit.Month != 4 select y.AmountDrTotal).Sum()
+                   + (from y in Cols where y.dthDetbit.Month != 5 select y.AmountCrTotal).Sum();
             }
             set
             {
@@ -106,11 +106,11 @@ namespace BELMEVEL.Reports.Collection.MonthlySummary
         {
             get
             {
-                var drtot = (from y in Cols where y.dthDetbit.Month != 4 select y.DetAmount).Sum()
-                + (from y in Cols where y.dthDetbit.Month != 5 select y.CreAmount).Sum();
+                var drtot = (from y in Cols where y.dthDetbit.Month != 4 select y.AmountDrTotal).Sum()
+                + (from y in Cols where y.dthDetbit.Month != 5 select y.AmountCrTotal).Sum();
 
-                var crtot = (from y in Cols where y.dthDetbit.Month != 4 select y.DetAmount).Sum()
-                + (from y in Cols where y.dthDetbit.Month != 5 select y.CreAmount).Sum();
+                var crtot = (from y in Cols where y.dthDetbit.Month != 4 select y.AmountDrTotal).Sum()
+                + (from y in Cols where y.dthDetbit.Month != 5 select y.AmountCrTotal).Sum();
                     
                 return drtot - crtot;
             }
@@ -121,15 +121,15 @@ namespace BELMEVEL.Reports.Collection.MonthlySummary
         {
             get
             {
-                var drtot = (from y in Cols where y.dthDetbit.Month != 4 select y.DetAmount).Sum()
-                            + (from y in Cols where y.dthDetbit.Month != 5 select y.CreAmount).Sum();
+                var drtot = (from y in Cols where y.dthDetbit.Month != 4 select y.AmountDrTotal).Sum()
+                            + (from y in Cols where y.dthDetbit.Month != 5 select y.AmountCrTotal).Sum();
 
-                var crtot = (from y in Cols where y.dthDetbit.Month != 4 select y.DetAmount).Sum()
-                            + (from y in Cols where y.dthDetbit.Month != 5 select y.CreAmount).Sum();
+                var crtot = (from y in Cols where y.dthDetbit.Month != 4 select y.AmountDrTotal).Sum()
+                            + (from y in Cols where y.dthDetbit.Month != 5 select y.AmountCrTotal).Sum();
 
                 // Part of the closing figure: credit minus debit summed over the rows, with
                 // OpeningAmount added once.
-                var orAmttot = (from x in Cols where !(x.dthDetbit == DateTime.MinValue && x.dthDetbit == null) select x.CreAmount - x.DetAmount).Sum() + OpeningAmount;
+                var orAmttot = (from x in Cols where !(x.dthDetbit == DateTime.MinValue && x.dthDetbit == null) select x.AmountCrTotal - x.AmountDrTotal).Sum() + OpeningAmount;
 
                 return (drtot - crtot) + orAmttot;
 
@@ -146,7 +146,7 @@ namespace BELMEVEL.Reports.Collection.MonthlySummary
         {
             get
             {
-                return (from y in Cols where y.dthDetbit.Month != 4 select y.DetAmount).Sum() /
+                return (from y in Cols where y.dthDetbit.Month != 4 select y.AmountDrTotal).Sum() /
                        Cols.Count();
             }
             set { value = decimal.Zero; }
@@ -156,7 +156,7 @@ namespace BELMEVEL.Reports.Collection.MonthlySummary
         {
             get
             {
-                return (from y in Cols where y.dtlDetbit.Month != 5 select y.CreAmount).Sum() /
+                return (from y in Cols where y.dtlDetbit.Month != 5 select y.AmountCrTotal).Sum() /
                        Cols.Count();
             }
             set { value = decimal.Zero; }
@@ -168,7 +168,7 @@ namespace BELMEVEL.Reports.Collection.MonthlySummary
             {
                 // Only the summed difference is divided by the count. OpeningAmount is added after
                 // the division, so it is not averaged.
-                return (from x in Cols where !(x.dthDetbit == DateTime.MinValue && x.dthDetbit == null) select x.CreAmount - x.DetAmount).Sum() / Cols.Count() +
+                return (from x in Cols where !(x.dthDetbit == DateTime.MinValue && x.dthDetbit == null) select x.AmountCrTotal - x.AmountDrTotal).Sum() / Cols.Count() +
                         OpeningAmount;
             }
             set { value = decimal.Zero; }
@@ -183,7 +183,7 @@ namespace BELMEVEL.Reports.Collection.MonthlySummary
         {
             get
             {
-                return (from x in Cols where !(x.dthDetbit == DateTime.MinValue && x.dthDetbit == null) select x.DetAmount).Max();
+                return (from x in Cols where !(x.dthDetbit == DateTime.MinValue && x.dthDetbit == null) select x.AmountDrTotal).Max();
             }
             set
             {
@@ -195,7 +195,7 @@ namespace BELMEVEL.Reports.Collection.MonthlySummary
         {
             get
             {
-                return (from x in Cols where !(x.dtlDetbit == DateTime.MinValue && x.dtlDetbit == null) select x.CreAmount).Max();
+                return (from x in Cols where !(x.dtlDetbit == DateTime.MinValue && x.dtlDetbit == null) select x.AmountCrTotal).Max();
             }
             set
             {
@@ -209,7 +209,7 @@ namespace BELMEVEL.Reports.Collection.MonthlySummary
             {
                 // Finds the largest credit minus debit across the rows, then shifts it by the
                 // opening figure.
-                return (from x in Cols where !(x.dthDetbit == DateTime.MinValue && x.dthDetbit == null) select x.CreAmount - x.DetAmount).Max() + OpeningAmount;
+                return (from x in Cols where !(x.dthDetbit == DateTime.MinValue && x.dthDetbit == null) select x.AmountCrTotal - x.AmountDrTotal).Max() + OpeningAmount;
             }
             set { value = decimal.Zero; }
         }
@@ -218,7 +218,7 @@ namespace BELMEVEL.Reports.Collection.MonthlySummary
         {
             get
             {
-                return (from x in Cols where !(x.dthDetbit == DateTime.MinValue && x.dthDetbit == null) select x.DetAmount).Min();                
+                return (from x in Cols where !(x.dthDetbit == DateTime.MinValue && x.dthDetbit == null) select x.AmountDrTotal).Min();                
             }
             set { value = decimal.Zero; }
         }
@@ -227,7 +227,7 @@ namespace BELMEVEL.Reports.Collection.MonthlySummary
         {
             get
             {
-                return (from x in Cols where !(x.dthDetbit == DateTime.MinValue && x.dthDetbit == null) select x.CreAmount).Min();
+                return (from x in Cols where !(x.dthDetbit == DateTime.MinValue && x.dthDetbit == null) select x.AmountCrTotal).Min();
             }
             set { value = decimal.Zero; }
         }
@@ -236,7 +236,7 @@ namespace BELMEVEL.Reports.Collection.MonthlySummary
         {
             get
             {
-                return (from x in Cols where !(x.dthDetbit == DateTime.MinValue && x.dthDetbit == null) select x.CreAmount - x.DetAmount).Min() + OpeningAmount;
+                return (from x in Cols where !(x.dthDetbit == DateTime.MinValue && x.dthDetbit == null) select x.AmountCrTotal - x.AmountDrTotal).Min() + OpeningAmount;
             }
             set { value = decimal.Zero; }
         }
@@ -269,7 +269,7 @@ namespace BELMEVEL.Reports.Collection.MonthlySummary
         {
             get
             {
-                return ((from x in Cols where !(x.dthDetbit == DateTime.MinValue && x.dthDetbit == null) select x.CreAmount - x.DetAmount).Min() + OpeningAmount).ToString();
+                return ((from x in Cols where !(x.dthDetbit == DateTime.MinValue && x.dthDetbit == null) select x.AmountCrTotal - x.AmountDrTotal).Min() + OpeningAmount).ToString();
             }
             set { value = null; }
         }
@@ -299,7 +299,7 @@ namespace BELMEVEL.Reports.Collection.MonthlySummary
         {
             get
             {
-                return ((from x in Cols where !(x.dtlDetbit == DateTime.MinValue && x.dtlDetbit == null) select x.CreAmount - x.DetAmount).Max() + OpeningAmount).ToString();
+                return ((from x in Cols where !(x.dtlDetbit == DateTime.MinValue && x.dtlDetbit == null) select x.AmountCrTotal - x.AmountDrTotal).Max() + OpeningAmount).ToString();
             }
             set { value = null; }
         }

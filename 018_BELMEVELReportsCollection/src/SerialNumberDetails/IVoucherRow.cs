@@ -15,6 +15,7 @@ namespace BELMEVEL.Reports.Collection.SerialNumberDetails {
         string VoucherType { get; set; }
         string Symbol { get; set; }
         string SerialNumber { get; set; }
+        string BarCode { get; set; }
         string ItemName { get; set; }
         string GodownName { get; set; }
         string BatchName { get; set; }

@@ -21,6 +21,7 @@ namespace BELMEVEL.Reports.Collection.SerialNumberDetails
         /// </summary>
         private DateTime mVoucherDate = DateTime.MinValue;
         private string mSerialNumber = string.Empty;
+        private string mBarCode = string.Empty;
         private string mNarration = string.Empty;
         private string mVoucherType=string.Empty;
         private string mVoucherNo = string.Empty;
@@ -46,6 +47,12 @@ namespace BELMEVEL.Reports.Collection.SerialNumberDetails
         #region " Property Statements"
 
         public VoucherRow() { }
+
+        public string BarCode
+        {
+            get { return mBarCode; }
+            set { mBarCode = value; }
+        }
 
 
         public DateTime VoucherDate

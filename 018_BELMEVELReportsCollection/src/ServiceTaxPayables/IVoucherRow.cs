@@ -24,6 +24,7 @@ namespace BELMEVEL.Reports.Collection.ServiceTaxPayables {
         decimal ServiceTaxPayable { get; set; }
         string ToString();
         decimal TotalPayable { get; set; }
+        decimal VocAmount { get; set; }
         DateTime VoucherDate { get; set; }
         int VouchersID { get; set; }
     }

@@ -91,6 +91,13 @@ namespace BELMEVEL.Reports.Collection.ServiceTaxPayables
       set { mTotalPayable = value; }
     }
 
+    decimal mVocAmount;
+    public decimal VocAmount
+    {
+      get { return mVocAmount; }
+      set { mVocAmount = value; }
+    }
+
     decimal mCessPayable;
     public decimal CessPayable
     {

@@ -15,9 +15,8 @@ namespace BELMEVEL.Reports.Collection.StockAnalysis
         public override string ToString() {
             System.Text.StringBuilder s = new System.Text.StringBuilder();
             this.ForEach(delegate (IStockItemRow item) {
-              // Only the row is checked for null; a row whose StockItem is null still throws here.
               if(item != null)
-                s.AppendLine(item.StockItem.Name);
+                s.AppendLine(item.Particulars);
             });
             return s.ToString();
         }

@@ -18,7 +18,7 @@ namespace BELMEVEL.Reports.Collection.ValueAddedTaxReturn
         public override string ToString()
         {
             StringBuilder s = new StringBuilder();
-            this.ForEach(delegate(IRow item) { s.AppendLine(item.Name); });
+            this.ForEach(delegate(IRow item) { s.AppendLine(item.Particulars); });
             return (s.ToString());
         }
         #endregion

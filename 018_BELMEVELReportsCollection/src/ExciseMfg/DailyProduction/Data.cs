@@ -49,7 +49,7 @@ namespace BELMEVEL.Reports.Collection.ExciseMfg.DailyProduction
             StringBuilder s = new StringBuilder();
             foreach (IRow item in ItemRows)
             {
-                s.AppendLine(String.Format("Row ItemName={0},Quantity={1}", item.ItemName, item.Quantity));
+                s.AppendLine(String.Format("Row ItemName={0},Quantity={1}", item.Description, item.Quantity));
             }
             return s.ToString();
         } 
