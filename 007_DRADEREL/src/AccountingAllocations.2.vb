@@ -26,7 +26,7 @@ Public Class AccountingAllocations
 
 #Region "IAccountingAllocations Members"
 
-    Default Public ReadOnly Property TotalAmount(Optional ByVal IsPos As Boolean = False) As Decimal Implements IAccountingAllocations.TotalAmount
+    Public ReadOnly Property TotalAmount(Optional ByVal IsPos As Boolean = False) As Decimal Implements IAccountingAllocations.TotalAmount
         Get
             If IsPos Then
                 Return Me.FindAll(New Predicate(Of IAccountingAllocation)(Function(item) item.DeemedPositive = True)).Sum(Function(v) v.Amount)
