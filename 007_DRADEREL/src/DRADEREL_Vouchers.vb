@@ -134,7 +134,7 @@ Public Interface IBaseMasterView
 End Interface
 
 Public Interface ICustomObject
-    Inherits IAddinContract
+    Inherits IPluginAdaptor
 
 #Region " Members "
 

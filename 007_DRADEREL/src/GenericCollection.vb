@@ -69,6 +69,15 @@ Public Class GenericCollection(Of T)
         End Set
     End Property
 
+    ''' <summary>
+    ''' Stops listening to its own changes and lets go of the parent voucher and object.
+    ''' </summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        RemoveHandler Me.ListChanged, AddressOf ListModified
+        Me._ParentVoucher = Nothing
+        Me._Parent = Nothing
+    End Sub
+
     Public Overridable Sub ListModified(ByVal sender As Object, ByVal e As System.ComponentModel.ListChangedEventArgs)
 
     End Sub

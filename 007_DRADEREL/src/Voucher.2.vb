@@ -5,7 +5,7 @@ Imports BELMEVEL
 Public Class Voucher
 
     Inherits BaseMasterEntity
-    Implements IVoucher, INotifyPropertyChanged
+    Implements IVoucher, INotifyPropertyChanged, IDisposable
 
 #Region "Events"
 
