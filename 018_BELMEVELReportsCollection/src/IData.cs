@@ -3,7 +3,7 @@ namespace BELMEVEL.Reports.Collection
     /// <summary>
     /// A report row that carries its own display text.
     /// </summary>
-    public interface IData
+    internal interface IData
     {
         string Text { get; }
     }

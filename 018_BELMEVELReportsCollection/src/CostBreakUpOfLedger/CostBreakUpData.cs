@@ -6,7 +6,7 @@ namespace BELMEVEL.Reports.Collection.CostBreakUpOfLedger
     /// <summary>
     /// Text layout of the cost break-up rows.
     /// </summary>
-    public static class CostBreakUpData
+    internal static class CostBreakUpData
     {
         /// <summary>
         /// The row's particulars followed by each column group's figures, as

@@ -5,7 +5,7 @@ namespace BELMEVEL.Reports.Collection.DayBook
     /// <summary>
     /// Text layout of the day book's ledger rows.
     /// </summary>
-    public static class LedgerData
+    internal static class LedgerData
     {
         /// <summary>
         /// The ledger's name, opening balance and debit and credit totals on one line.

@@ -1,6 +1,5 @@
 using System;
 using System.Text;
-using BELMEVEL.Common;
 
 namespace BELMEVEL.Reports.Collection.MaterialConsumptionSummary {
     /// <summary>
@@ -25,7 +24,7 @@ namespace BELMEVEL.Reports.Collection.MaterialConsumptionSummary {
         /// fields appear without editing this method.
         /// </summary>
         public override string ToString() {
-            return BELMEVEL.Common.DebugVisualizer.ToString(this);
+            return DebugVisualizer.ToString(this);
         }
     }
 
@@ -106,7 +105,7 @@ namespace BELMEVEL.Reports.Collection.MaterialConsumptionSummary {
         }
 
         public override string ToString() {
-            return BELMEVEL.Common.DebugVisualizer.ToString(this);
+            return DebugVisualizer.ToString(this);
         }
     }
 

@@ -5,7 +5,7 @@ namespace BELMEVEL.Reports.Collection.OrderDetails
     /// <summary>
     /// Text layout of the order details voucher rows.
     /// </summary>
-    public static class OrderDetailData
+    internal static class OrderDetailData
     {
         /// <summary>
         /// The order, its date, party and item with ordered and balance quantities on one line.

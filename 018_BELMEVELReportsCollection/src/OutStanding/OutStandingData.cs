@@ -6,7 +6,7 @@ namespace BELMEVEL.Reports.Collection.OutStanding
     /// <summary>
     /// Text layout of the outstanding report rows.
     /// </summary>
-    public static class OutStandingData
+    internal static class OutStandingData
     {
         /// <summary>
         /// The totals on the first line, then one line per voucher row and the on-account row.

@@ -1,5 +1,4 @@
 using System;
-using BELMEVEL.Common;
 
 namespace BELMEVEL.Reports.Collection.SalePending
 {
@@ -122,7 +121,7 @@ namespace BELMEVEL.Reports.Collection.SalePending
         #region methods
         public override string ToString()
         {
-            return BELMEVEL.Common.DebugVisualizer.ToString(this);
+            return DebugVisualizer.ToString(this);
         }
         #endregion
 

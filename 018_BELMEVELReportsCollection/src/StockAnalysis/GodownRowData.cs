@@ -5,7 +5,7 @@ namespace BELMEVEL.Reports.Collection.StockAnalysis
     /// <summary>
     /// Text layout of the stock analysis godown rows.
     /// </summary>
-    public static class GodownRowData
+    internal static class GodownRowData
     {
         /// <summary>
         /// Godown and batch, then inward and outward quantity, rate and value, each followed by a

@@ -6,7 +6,7 @@ namespace BELMEVEL.Reports.Collection.StockSummary
     /// <summary>
     /// Text layout of the stock summary data.
     /// </summary>
-    public static class StockSummaryData
+    internal static class StockSummaryData
     {
         /// <summary>
         /// One line per top-level row (the stock item or group name); no rows give an empty

@@ -5,7 +5,7 @@ namespace BELMEVEL.Reports.Collection.Utility
     /// <summary>
     /// Diagnostic dumps of report collections: one line per object, indented by its level.
     /// </summary>
-    public static class Data
+    internal static class Data
     {
         /// <summary>
         /// Appends a new line, level tabs and the object's fields and properties. It never calls
@@ -13,7 +13,7 @@ namespace BELMEVEL.Reports.Collection.Utility
         /// </summary>
         public static void ToString(StringBuilder s, int level, object item)
         {
-            s.Append('\n').Append('\t', level).Append(BELMEVEL.Common.DebugVisualizer.ToString(item));
+            s.Append('\n').Append('\t', level).Append(DebugVisualizer.ToString(item));
         }
     }
 }

@@ -1,6 +1,5 @@
 using System;
 using System.Text;
-using BELMEVEL.Common;
 
 namespace BELMEVEL.Reports.Collection.Audit.Ledgers
 {

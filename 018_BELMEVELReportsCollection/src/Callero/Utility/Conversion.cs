@@ -5,7 +5,7 @@ namespace Callero.Utility
     /// <summary>
     /// Numeric conversions for report figures.
     /// </summary>
-    public static class Conversion
+    internal static class Conversion
     {
         /// <summary>
         /// Rounds value to the given number of decimal places, away from zero

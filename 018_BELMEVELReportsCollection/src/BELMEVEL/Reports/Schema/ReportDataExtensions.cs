@@ -3,7 +3,7 @@ namespace BELMEVEL.Reports.Schema
     /// <summary>
     /// State checks on report data objects.
     /// </summary>
-    public static class ReportDataExtensions
+    internal static class ReportDataExtensions
     {
         /// <summary>
         /// True when the data object has changes pending. Report data is filled once and never

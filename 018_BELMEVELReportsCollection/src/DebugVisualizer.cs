@@ -2,13 +2,13 @@ using System;
 using System.Reflection;
 using System.Text;
 
-namespace BELMEVEL.Common
+namespace BELMEVEL.Reports.Collection
 {
     /// <summary>
     /// Text form of a report object for debugging: its type name and every public field and
     /// readable property with its value, as "Row { A = 1, B = x }".
     /// </summary>
-    public static class DebugVisualizer
+    internal static class DebugVisualizer
     {
         public static string ToString(object item)
         {
