@@ -17,3 +17,10 @@ Public MustInherit Class BaseArrayList(Of T)
     Public MustOverride Function RemoveEntity(ByVal GUID As String) As Boolean
 
 End Class
+
+''' <summary>
+''' Typed list base for BaseArrayList.
+''' </summary>
+Public Class ArrayList(Of T)
+    Inherits System.Collections.Generic.List(Of T)
+End Class

@@ -155,19 +155,6 @@ Public Enum eExciseRule
     CT3 = 6
 End Enum
 
-''' <summary>
-''' Values are implicit, so DialogCancel is 0 and S_OK is 3. Inserting a member renumbers every
-''' member after it.
-''' </summary>
-Public Enum eOpenCompanyResult
-    DialogCancel
-    InvalidFile
-    LoginFailed
-    S_OK
-    FileIsReadOnly
-    FileDoesNotExist
-End Enum
-
 Public Enum eCommissionType
     AsFlatRate = 0
     AsPercent = 1
@@ -278,6 +265,7 @@ Public Enum eAppearanceOfNames
     AliasOnly = 2
     NameAlias = 0
     NameOnly = 3
+    AliasAndOriginal = 4
 End Enum
 
 Public Enum eRefreshID

@@ -4,7 +4,7 @@ Imports System.Data.OleDb
 ''' <summary>
 ''' Implementers must supply CompareTo, which List(Of T).Sort uses when no comparer is given.
 ''' </summary>
-Public Interface IBaseEntity
+Partial Public Interface IBaseEntity
     Inherits IComparable
     ReadOnly Property RemoteID() As String
     ReadOnly Property MasterInterface() As IBaseMasterEntity

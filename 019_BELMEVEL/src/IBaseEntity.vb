@@ -5,7 +5,7 @@ Imports System.Collections
 ''' Root of every entity. It inherits IDisposable, so owners must dispose the entities they
 ''' hold.
 ''' </summary>
-Public Interface IBaseEntity
+Partial Public Interface IBaseEntity
     Inherits IDisposable
 
 

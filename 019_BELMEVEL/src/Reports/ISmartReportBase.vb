@@ -13,6 +13,11 @@ Public Enum SummaryItemType
     None = 6
     Sum = 0
 End Enum
+''' <summary>
+''' Common base of the smart-list and pivot report contracts; each adds its own members.
+''' </summary>
+Public Interface ISmartReportBase
+End Interface
 Public Structure SummaryItem
     Public FieldName As String
     Public SummaryItemType As SummaryItemType

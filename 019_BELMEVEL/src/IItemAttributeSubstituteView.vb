@@ -1,0 +1,6 @@
+''' <summary>
+''' Child view of the IItemAttributeSubstitute rows that belong to one owner entity.
+''' </summary>
+Public Interface IItemAttributeSubstituteView
+    Inherits IBaseChildView
+End Interface

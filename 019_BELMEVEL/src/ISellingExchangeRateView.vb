@@ -1,0 +1,6 @@
+''' <summary>
+''' Child view of the ISellingExchangeRate rows that belong to one owner entity.
+''' </summary>
+Public Interface ISellingExchangeRateView
+    Inherits IBaseChildView
+End Interface
