@@ -7,4 +7,5 @@ Public Enum ENUM_CONNECTION
     ''' </summary>
     ADODB = 0
     DataShape = 1
+    TMPLTO_CON = 2
 End Enum

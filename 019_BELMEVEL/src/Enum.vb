@@ -43,6 +43,9 @@ Public Enum eStandardUoM
     Inch = 1
     Meter = 2
     Centimeter = 3
+    Cubic_Foot = 4
+    Cubic_Meter = 5
+    TonnageCum = 6
 End Enum
 ''' <summary>
 ''' Each value is set explicitly and they run without gaps from 0 to 161. Reordering lines

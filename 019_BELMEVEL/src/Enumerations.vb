@@ -292,6 +292,8 @@ Public Enum eRefreshID
     Machine
     WorkCenter
     Sequence
+    None = NA
+    ItemAttributeView
 End Enum
 
 ''' <summary>
@@ -364,6 +366,17 @@ Public Enum MultiUserSecurity
     Attributes
     AttributesDetails
     LCMaster
+    NOT_AVAILABLE = 0
+    Designation = Payroll_Designation
+    Employee = Payroll_Employee
+    EmployeeLoan = Payroll_EmployeeLoan
+    LoanLeaveMaster = Payroll_Loan
+    LocationMaster = Payroll_Location
+    Ledgers = Ledger
+    entityCurrency = Currency
+    E_WorkCenter = WorkCenter
+    Masters = Sequence + 1
+    EssentialMaster
 End Enum
 
 ''' <summary>
@@ -420,6 +433,9 @@ Public Enum eNature
     Expenses = 2
     Income = 3
     Liabilities = 4
+    Asset = Assets
+    Expense = Expenses
+    Liability = Liabilities
 End Enum
 
 Public Enum eRoundingMethods
@@ -584,6 +600,7 @@ Public Enum eEntryStyle
     QuickReceipt = 2
     CommissionJournal = 3
     PayRoll = 4
+    [Default] = Normal
 End Enum
 
 Public Enum eMethodOfAllocation

@@ -416,4 +416,7 @@ Public Enum eTaxClassification
     Sales_Bullion_Sarafa_Dealers_Composition = 361
     Sales_Composition_Tax_0_05 = 362
     Works_Contract_Composition_Tax_0_5 = 363
+    None = 0
+    VAT = 364
+    Exempt = 365
 End Enum
