@@ -10,6 +10,10 @@ Imports System.ServiceProcess
     Inherits Installer
     Public Sub New()
         MyBase.New()
+        ' Mono's installutil hands the installers no Context, so one is read from the command line
+        ' (/mydir=...); Mono keeps the leading "/" in the key, hence the trim. InstallUtil on
+        ' Windows sets its own Context over this one.
+        Context = New InstallContext(Nothing, Array.ConvertAll(Environment.GetCommandLineArgs(), Function(a) a.TrimStart("/"c, "-"c)))
     End Sub 'New
     Private Sub ShowMessage(ByVal ex As Exception)
     End Sub
@@ -48,10 +52,9 @@ Imports System.ServiceProcess
             Dim fileinf As FileInfo
 
             For Each sFileName In files
-                ' Lowercased so the prefix test also matches names like LOG_1.TXT.
-                sFileName = sFileName.ToLower()
                 fileinf = New FileInfo(sFileName)
-                If (fileinf.Name.StartsWith("log_") OrElse fileinf.Name.StartsWith("belmevel-log")) Then
+                ' Lowercased so the prefix test also matches names like LOG_1.TXT.
+                If (fileinf.Name.ToLower().StartsWith("log_") OrElse fileinf.Name.ToLower().StartsWith("belmevel-log")) Then
                     ' Caught per file so one locked file doesn't stop the rest.
                     Try
                         fileinf.Delete()
