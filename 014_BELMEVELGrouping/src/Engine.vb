@@ -25,6 +25,13 @@ Public Class Engine
 
     Friend isDataTable As Boolean
 
+    Public Sub New()
+        mGroupBy = New List(Of String)
+        mRecordFilters = New RecordFilterCollection
+        mSummaries = New SummaryDescriptorCollection
+        mSummaries.Engine = Me
+    End Sub
+
 #Region " Properties "
 
     ' A collection of record filters used to filter the returned records from
@@ -192,20 +199,22 @@ Public Class Engine
 
     ''' <summary>
     ''' Only the descriptor at index is handled. It is read from PrimaryGroup, so mPrimaryGroup
-    ''' must already be set.
+    ''' must already be set. The group gets its own copy, so each group keeps its own result.
     ''' </summary>
     Private Sub CreateSummaries(ByVal g As GroupRow, ByVal index As Integer)
         Dim Summaries As SummaryDescriptorCollection
+        Dim sd As SummaryDescriptor
 
         Summaries = mPrimaryGroup.SummaryRow.Summaries
-        CType(Summaries.Item(index), SummaryDescriptor).SummaryObject = CType(CType(Summaries.Item(index), SummaryDescriptor).CreateSummary(), SummaryBase)
-        g.SummaryRow.Summaries.Add(CType(Summaries.Item(index), SummaryDescriptor))
+        sd = CType(Summaries.Item(index), SummaryDescriptor)
+        g.SummaryRow.Summaries.Add(sd.Name, sd.Field, sd.CreateSummary)
+        g.SummaryRow.Summaries.Item(index).SummaryObject = CType(sd.CreateSummary(), SummaryBase)
     End Sub
 
     ''' <summary>
     ''' Each record must be a DataRow. Otherwise TryCast yields Nothing and .Item throws
-    ''' NullReferenceException. A group is added for every record, so two records with the same
-    ''' first GroupBy value give two groups with the same Name.
+    ''' NullReferenceException. A group is added for the first record of each first GroupBy
+    ''' value.
     ''' </summary>
     Private Sub CreatePrimaryGroupObjectNew(ByVal dr As Object)
         Dim g As GroupRow
@@ -213,9 +222,13 @@ Public Class Engine
 
 
         g = New GroupRow(Me, TryCast(dr, DataRow).Item(Me.mGroupBy.Item(0)).ToString)
+        r = mPrimaryGroup.GroupRowCollection.Find(Function(x) x.Name = g.Name)
+        If r IsNot Nothing Then Exit Sub
 
         ' Create and add to the summaries collection the summary objects
-        CreateSummaries(g, 0)
+        For i As Integer = 0 To mSummaries.Count - 1
+            CreateSummaries(g, i)
+        Next
         mPrimaryGroup.GroupRowCollection.Add(g)
     End Sub
 
@@ -229,6 +242,7 @@ Public Class Engine
 
         ' The root has an empty name. It only holds the first-level groups.
         mPrimaryGroup = New GroupRow(Me, "")
+        mPrimaryGroup.SummaryRow.Summaries = mSummaries
 
         For Each r In mDataSource
             CreatePrimaryGroupObjectNew(r)
@@ -364,57 +378,50 @@ Public Class Engine
 
     ' Creates the nested GroupRows for levels 1 to n-1. These GroupRow objects are
     ' added to the GroupRowCollection property
-    Public Sub CreatePrimaryGroupObject(ByVal parentGroups As GroupRowCollection, ByVal level As Integer)
+    Public Sub CreatePrimaryGroupObject(ByVal parentGroups As GroupRowCollection, ByVal level As Integer, Optional ByVal records As IList = Nothing)
         ' level must be a valid GroupBy index, and Filter must have run so mFilteredRecords is
-        ' set. Each record must have the property, and a Nothing value makes ToString throw
-        ' NullReferenceException. New children go into g's own collection, not parentGroups,
-        ' so the outer loop is not disturbed.
+        ' set. Each record must have the field. New children go into g's own collection, not
+        ' parentGroups, so the outer loop is not disturbed. Every group keeps all the records
+        ' under it, so its summaries cover its sub-groups too.
         Dim g As GroupRow
-        Dim lastField As System.Reflection.PropertyInfo
-        Dim groupField As System.Reflection.PropertyInfo
         Dim r As Object
 
-        ' Get the property information for the group by field
-        groupField = CType(fieldDict.Item(mGroupBy(level)), System.Reflection.PropertyInfo)
+        ' Level 0 sorts all the filtered records; a lower level only its parent's records.
+        If records Is Nothing Then records = mFilteredRecords
 
         ' Fetch each group in the parentGroups collection
         For Each g In parentGroups
             ' Fetch the group by column value from the mFilteredRecords
             ' instance of IList that is completely filtered
-            For Each r In mFilteredRecords
-                ' If the value is different from the group row value then create a new group
-                ' which is YYYY where XXXX.YYYY was the old group. In the inital call, we use
-                ' created from level=0 for YYYY. The XXXX is the name extracted from the
-                ' the object instance of the object that was passed in. We are relying on the
-                ' ToString method to carry the group name.
-
-                If Not g.Name = groupField.GetValue(r, Nothing).ToString Then
-
+            For Each r In records
+                ' We are relying on the ToString method to carry the group name.
+                If g.Name = GetValue(mGroupBy(level), r).ToString Then
+                    g.RecordRowCollection.Add(r)
                     ' This is the driving call to create a sub-group from a group object
                     ' g (as parentGroup)
-                    CreatePrimaryGroupObject(g, mGroupBy(level))
+                    If level < mGroupBy.Count - 1 Then CreatePrimaryGroupObject(g, mGroupBy(level), r)
                 End If
             Next
+            If level < mGroupBy.Count - 1 Then CreatePrimaryGroupObject(g.GroupRowCollection, level + 1, g.RecordRowCollection)
         Next
     End Sub
 
     ' Create groups for levels 1 to n-1. The groups are added to the GroupRowCollection
     ' property
-    Public Sub CreatePrimaryGroupObject(ByVal parentGroup As GroupRow, ByVal groupByFieldName As String)
+    Public Sub CreatePrimaryGroupObject(ByVal parentGroup As GroupRow, ByVal groupByFieldName As String, ByVal record As Object)
         ' groupByFieldName must not be the last GroupBy entry, because IndexOf + 1 would then
         ' be out of range and throw. A name not in GroupBy gives IndexOf -1, so the first
-        ' field is used.
+        ' field is used. A child of the same name is made only once.
         Dim r As GroupRow
-        Dim q As Object
+        Dim q As String
 
-        ' This call would bring the object represented by the group field
-        ' name to the value in the groupField property (in the model)
-        r = New GroupRow(Me, "")
-
-        ' Bring in the recursion here to continue to build the child group
-        ' and continue down the chain until we reach the inside most group-by
-        q = Me.fieldDict.Item(Me.mGroupBy(Me.mGroupBy.IndexOf(groupByFieldName) + 1))
-        CType(q, System.Reflection.PropertyInfo).GetValue(r, Nothing)
+        ' The child is named by the record's value of the next group-by field
+        q = GetValue(Me.mGroupBy(Me.mGroupBy.IndexOf(groupByFieldName) + 1), record).ToString
+        If parentGroup.GroupRowCollection.Exists(Function(x) x.Name = q) Then Exit Sub
+        r = New GroupRow(Me, q)
+        For i As Integer = 0 To mSummaries.Count - 1
+            CreateSummaries(r, i)
+        Next
 
         ' Free of the group by fields being used to control the grouping
         parentGroup.GroupRowCollection.Add(r)
@@ -443,16 +450,21 @@ Public Class Engine
             Dim sd As SummaryDescriptor
 
             For Each sd In g.SummaryRow.Summaries
+                sd.SummaryObject = sd.CreateSummary()
             Next
         End If
 
         Dim r As Object
-        ' Only g's own records are visited. Child groups are not walked here.
+        ' g's own records, then each child group in turn.
         For Each r In g.RecordRowCollection
             ' Itterate through each record of the group and
             ' and pass in the GroupRow object that has aggregates
             For Each Summary In g.SummaryRow.Summaries
+                Summary.SummaryObject.Combine(Summary, r)
             Next
+        Next
+        For Each GroupRow In g.GroupRowCollection
+            CreateSummaries(GroupRow)
         Next
         Return
     End Sub

@@ -55,12 +55,14 @@ Public Class GroupRow
     End Function
 
     ''' <summary>
-    ''' Neither collection is created here. GroupRowCollection and RecordRowCollection stay
-    ''' Nothing until a Friend setter assigns them.
+    ''' Starts with empty child groups, records and summaries.
     ''' </summary>
     Public Sub New(ByVal engine As Engine, ByVal name As String)
         Me.Name = name
         Me.mEngine = engine
+        mGroupRowCollection = New GroupRowCollection
+        mRecordRowCollection = New RecordRowCollection
+        mSummaryRow = New SummaryRow(engine)
     End Sub
 
 

@@ -1,3 +1,22 @@
+#Region " SummaryBase class "
+
+''' <summary>
+''' Base of the summaries: each group gets its own instance, and Combine adds one record to it.
+''' </summary>
+Public MustInherit Class SummaryBase
+    Implements IDisposable
+
+    Public MustOverride Sub Combine(ByVal sd As SummaryDescriptor, ByVal record As Object)
+
+    Protected Overridable Sub Dispose(ByVal disposing As Boolean)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Dispose(True)
+    End Sub
+End Class
+#End Region
+
 #Region " CountSummary class "
 
 ''' <summary>
@@ -56,15 +75,9 @@ Public Class SumSummary
     End Function
 
     Public Overrides Sub Combine(ByVal sd As SummaryDescriptor, ByVal record As Object)
-        ' Starts from 0 for primitive field types. For other types value stays Nothing, which
-        ' CType also reads as 0.
-        If Me.value Is Nothing AndAlso sd.Engine.fieldDict(sd.Field).PropertyType.IsPrimitive Then
-            value = 0
-        End If
-        ' Sums as Integer whatever the field type. Fractions round to even, so 2.5 plus 3.5
-        ' adds 2 + 4 = 6. A total past Int32.MaxValue throws OverflowException, and DBNull
-        ' throws InvalidCastException.
-        value = CType(value, Integer) + CType(sd.Engine.GetValue(sd.Field, record), Integer)
+        ' value starts as Nothing, which CType reads as 0. Sums as Decimal, so fractions are
+        ' kept; DBNull throws InvalidCastException.
+        value = CType(value, Decimal) + CType(sd.Engine.GetValue(sd.Field, record), Decimal)
     End Sub
 
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
@@ -168,7 +181,7 @@ Public Class DistinctSummary
     End Function
 
     Public Overrides Function ToString() As String
-        Return distinctHT.ToString
+        Return distinctHT.Count.ToString
     End Function
 
     Public Overrides Sub Combine(ByVal sd As SummaryDescriptor, ByVal record As Object)
