@@ -61,13 +61,13 @@ Public Class ValuationHelper
         ' Each method shares the BaseValuationMethod.Grouping step. A method value not listed here
         ' leaves valueMethod as Nothing and groups nothing.
         Select Case method
-            Case eValuationMethod.Average
+            Case eValuationMethod.AverageCost
                 valueMethod = New AverageValuationMethod()
                 valueMethod.Grouping(stockVouchers)
             Case eValuationMethod.FIFO
                 valueMethod = New FIFOValuationMethod()
                 valueMethod.Grouping(stockVouchers)
-            Case eValuationMethod.LastPurchase
+            Case eValuationMethod.LastPurchaseCost
                 valueMethod = New LastPurchaseValuationMethod()
                 valueMethod.Grouping(stockVouchers)
             Case eValuationMethod.LIFO

@@ -23,6 +23,10 @@ Public Enum eFieldNames
     VoucherDate = 2
     CostingMethod = 3
     StockItemID = 4
+    ActualQuantity = 5
+    Rate = 6
+    Amount = 7
+    TrackingNumber = 8
 End Enum
 
 Public Enum eSummary

@@ -86,6 +86,8 @@ Public MustInherit Class BaseRow
 
     Implements IRow
 
+    Public Event GotFocus As EventHandler Implements IRow.GotFocus
+    Public Event LostFocus As EventHandler Implements IRow.LostFocus
 
     Public MustOverride Sub Draw(ByVal e As System.Windows.Forms.PaintEventArgs, ByVal rect As Rectangle) Implements IRow.Draw
 
