@@ -85,7 +85,7 @@ Public NotInheritable Class BELMEVELException : Inherits ApplicationException
 #Region "Class Interface-Exposed Members"
 
     '------------------------------------------------------------------------------------------------------------------------------
-    Public Sub AppendToErrorString(ByVal appendString As String)
+    Public Sub AppendToErrorString(ByVal appendString As String) Implements ITPPException.AppendToErrorString
 
     End Sub
 

@@ -14,7 +14,7 @@ Public MustInherit Class BaseObject : Implements IBaseObject
     ''' <summary>
     ''' Returns a new instance and leaves Me untouched; callers copy the values they need across.
     ''' </summary>
-    Public Function LoadXML(ByVal xml As String) As Object
+    Public Function LoadXML(ByVal xml As String) As Object Implements IBaseObject.LoadXML
         Dim rxml As System.IO.StringReader
         rxml = New System.IO.StringReader(xml)
         Dim serializer As New System.Xml.Serialization.XmlSerializer(Me.GetType())
@@ -24,7 +24,7 @@ Public MustInherit Class BaseObject : Implements IBaseObject
     ''' <summary>
     ''' Overridden to return the serialized XML of this object instead of the type name.
     ''' </summary>
-    Public Overrides Function ToString() As String
+    Public Overrides Function ToString() As String Implements IBaseObject.ToString
         Dim serializer As New System.Xml.Serialization.XmlSerializer(Me.GetType())
 
         Dim wXml As New System.IO.StringWriter()

@@ -121,7 +121,7 @@ Partial Public Class CompanyAccount
         Return securityInfo
     End Function
 
-    Public Property Features() As IFeaturesType Implements ICompanyAccount.DBFeatures
+    Public Property Features() As IFeaturesType Implements ICompanyAccount.Features
         Get
             Return mFeatures
         End Get
@@ -257,7 +257,7 @@ Partial Public Class CompanyAccount
         End Get
     End Property
 
-    Public Property DatabaseLocation() As String Implements ICompanyAccount.DatabaseLocation
+    Public Property DatabaseLocation() As String
         Get
             Return m_DatabaseLocation
 
@@ -313,7 +313,7 @@ Partial Public Class CompanyAccount
 
 #Region " Database Connection String "
 
-    Public Property SQLServerDatabaseConnectionString() As String Implements ICompanyAccount.SQLDatabaseConnectionString
+    Public Property SQLServerDatabaseConnectionString() As String
         Get
             ' The string is stored without a provider, so whatever provider the setter
             ' received, the getter reports Jet 4.0.
@@ -324,7 +324,7 @@ Partial Public Class CompanyAccount
         End Set
     End Property
     Private mdatabaseConnectionString As String
-    Public Property DatabaseConnectionString() As String Implements ICompanyAccount.DatabaseConnectionString
+    Public Property DatabaseConnectionString() As String
 
         Get
             ' A Nothing or empty stored value makes the getter return Nothing. The setter
@@ -350,7 +350,7 @@ Partial Public Class CompanyAccount
 #End Region
 
 #Region "  DBConnection Function  "
-    Public Function DBConnection() As System.Data.IDbConnection
+    Public Function DBConnection() As System.Data.IDbConnection Implements ICompanyAccount.DBConnection
         If IDBCon Is Nothing Then
             ' Built only once; later changes to DatabaseConnectionString do not reach this
             ' object.
@@ -368,14 +368,14 @@ Partial Public Class CompanyAccount
         Return IDBCon
     End Function
 
-    Public Function Connection() As ADODB.Connection
+    Public Function Connection() As ADODB.Connection Implements ICompanyAccount.Connection
 
         ' The parameterless overload always uses TMPLTO_CON.
         Return Me.Connection(ENUM_CONNECTION.TMPLTO_CON)
 
     End Function
 
-    Public Function Connection(ByVal ConnectionType As ENUM_CONNECTION) As ADODB.Connection
+    Public Function Connection(ByVal ConnectionType As ENUM_CONNECTION) As ADODB.Connection Implements ICompanyAccount.Connection
         If adConnection Is Nothing Then
             adConnection = New ADODB.Connection
         End If
@@ -464,6 +464,71 @@ Partial Public Class CompanyAccount
     End Function
 
 #End Region
+
+    Private mName As String
+    Private mAddressOne As String
+    Private mAddressTwo As String
+    Private mAddressThree As String
+    Private mFiscalYearDetails As IFiscalYearCollection
+
+    Public Property Name() As String
+        Get
+            Return mName
+        End Get
+        Set(ByVal value As String)
+            mName = value
+        End Set
+    End Property
+
+    Public Property AddressOne() As String
+        Get
+            Return mAddressOne
+        End Get
+        Set(ByVal value As String)
+            mAddressOne = value
+        End Set
+    End Property
+
+    Public Property AddressTwo() As String
+        Get
+            Return mAddressTwo
+        End Get
+        Set(ByVal value As String)
+            mAddressTwo = value
+        End Set
+    End Property
+
+    Public Property AddressThree() As String
+        Get
+            Return mAddressThree
+        End Get
+        Set(ByVal value As String)
+            mAddressThree = value
+        End Set
+    End Property
+
+    Public Property FiscalYearDetails() As IFiscalYearCollection Implements ICompanyAccount.FiscalYearDetails
+        Get
+            Return mFiscalYearDetails
+        End Get
+        Set(ByVal value As IFiscalYearCollection)
+            mFiscalYearDetails = value
+        End Set
+    End Property
+
+    Public ReadOnly Property CurrencyDecimalPlace() As Integer Implements ICompanyAccount.CurrencyDecimalPlace
+        Get
+            Return gCompany.DecimalPlaces
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Opens this company's database (ADODB connection) and marks the connection established.
+    ''' </summary>
+    Friend Sub OpenCompany()
+        Connection()
+        m_IsConnectionEstablished = True
+    End Sub
 
     Public Sub New(ByVal parent As ICompanyAccountView)
         ' Each company gets its own CRA4 instance. The parent argument is not stored.
@@ -561,6 +626,76 @@ InvalidActiveCompanyKey:
 #End Region
 
 #Region "Functions"
+    ''' <summary>
+    ''' Opens the company at sDataLocation (its database on the server), adds it to the
+    ''' collection and makes it the active company.
+    ''' </summary>
+    Public Function OpenCompany(ByVal sDataLocation As String, ByVal bSilent As Boolean) As eOpenCompanyResult Implements ICompanyAccountView.OpenCompany
+        If sDataLocation Is Nothing OrElse sDataLocation.Length = 0 Then
+            Return eOpenCompanyResult.eOCR_MISSING_PATH
+        End If
+        Dim result As eOpenCompanyResult
+        Try
+            result = AddMDBConnection(sDataLocation)
+        Catch ex As Exception
+            If Not bSilent Then ShowErrorMessage(ex.Message)
+            Return eOpenCompanyResult.eOCR_UNKNOWN_ERROR
+        End Try
+        If result = eOpenCompanyResult.eOCR_OPENED Then
+            Me.ActiveCompany = CompKey(sDataLocation)
+        End If
+        Return result
+    End Function
+
+    ''' <summary>
+    ''' Opens the company as OpenCompany(sDataLocation, bSilent) does, then logs userName in:
+    ''' a user whose (encrypted) name and password are not in Users gets eOCR_ACCESS_DENIED and
+    ''' the company is shut again.
+    ''' </summary>
+    Public Function OpenCompany(ByVal sDataLocation As String, ByVal bSilent As Boolean, ByVal userName As String, ByVal password As String) As eOpenCompanyResult Implements ICompanyAccountView.OpenCompany
+        Dim result As eOpenCompanyResult = OpenCompany(sDataLocation, bSilent)
+        If result <> eOpenCompanyResult.eOCR_OPENED Then Return result
+
+        Dim key As Integer = Me.ActiveCompany
+        Dim userID As Object = cDBMisc.ExecuteQueryReturnField( _
+            "SELECT UserID FROM Users WHERE Username = @p0 AND Password = @p1", _
+            cPublic.Encrypt(userName), cPublic.Encrypt(password))
+        If userID Is Nothing OrElse IsDBNull(userID) Then
+            ShutDown(key, True)
+            Return eOpenCompanyResult.eOCR_ACCESS_DENIED
+        End If
+        Me.Item(key).UserID = CInt(userID)
+        Return result
+    End Function
+
+    ''' <summary>
+    ''' Opens the company at the default data location.
+    ''' </summary>
+    Public Function OpenCompany(Optional ByVal bSilent As Boolean = False) As eOpenCompanyResult Implements ICompanyAccountView.OpenCompany
+        Return OpenCompany(DefaultMDBPath, bSilent)
+    End Function
+
+    ''' <summary>
+    ''' Closes the company with this key and removes it; when it was the active company, no
+    ''' company (or the first one left) becomes active. Raises AfterCompanyShutDown.
+    ''' </summary>
+    Public Sub ShutDown(ByVal key As Integer, Optional ByVal bSilentMode As Boolean = False) Implements ICompanyAccountView.ShutDown
+        If Not Me.ContainsKey(key) Then Return
+        Me.Item(key).Dispose()
+        Me.Remove(key)
+        If m_iActiveCompany = key Then
+            m_iActiveCompany = 0
+            If Me.Count > 0 Then m_iActiveCompany = Me.Keys(0)
+        End If
+        RaiseEvent AfterCompanyShutDown(key)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each key As Integer In New List(Of Integer)(Me.Keys)
+            ShutDown(key, True)
+        Next
+    End Sub
+
     Private Function AddMDBConnection(ByVal sDataLocation As String) As eOpenCompanyResult
         Dim IsSql As Boolean
 
@@ -605,6 +740,8 @@ InvalidActiveCompanyKey:
 
         End With
 
+        Me.Item(objCompany.Key) = objCompany
+        Return eOpenCompanyResult.eOCR_OPENED
     End Function
 
     Private Function AddSQLConnection(ByVal conString As String, ByVal sqlVersion As String) As eOpenCompanyResult
@@ -616,10 +753,7 @@ InvalidActiveCompanyKey:
         Dim sSql As String
         Dim rs As ADODB.Recordset
 
-        ''l 030714, Issue: 41416
-        If adConnection Is Nothing OrElse adConnection.State = ADODB.ObjectStateEnum.adStateClosed Then
-            OpenCompany()
-        End If
+        Dim adConnection As ADODB.Connection = Me.Item(Me.ActiveCompany).Connection()
 
         ' If login is sql, then check userid 0 for belmevel. else search user admin=1
         If bIsSql Then

@@ -52,7 +52,7 @@ Public Class FBTDetails
     End Property
 
 
-    Public Property IsPurchaseApplicable() As Boolean Implements IFBTDetails.IsPurchaseApplicable
+    Public Property IsPurchaseApplicable() As Boolean Implements IFBTDetails.IsSurchargeApplicable
         Get
             Return Me.mIsPurchaseApplicable
 
@@ -61,6 +61,8 @@ Public Class FBTDetails
             Me.mIsPurchaseApplicable = Value
         End Set
     End Property
+
+    Public Property PanIncomeTaxNumber() As String Implements IFBTDetails.PanIncomeTaxNumber
 
     ''' <summary>
     ''' Load, Reset and Save have empty bodies, so calling them leaves every property as it is.

@@ -9,9 +9,9 @@ Friend Class FiscalPeriod
 
 
     ''' <summary>
-    ''' The optional parameters are not used; the query is always the same.
+    ''' The query is always the same.
     ''' </summary>
-    Public Function DataQuery(Optional ByVal LedgerID As Integer = 0, Optional ByVal IsSales As Boolean = False, Optional ByVal iRow As Integer = 0) As String Implements BELMEVEL.ILookupDataProvider.DataQuery
+    Public Function DataQuery() As String Implements BELMEVEL.ILookupDataProvider.DataQuery
         Dim lQuery As String
         lQuery = "Select AccountingPeriodID, FiscalPeriod from tblaccountingperiods"
 
@@ -22,7 +22,7 @@ Friend Class FiscalPeriod
             Return "Accounting Period"
         End Get
     End Property
-    Public Property ID() As Integer Implements BELMEVEL.ILookupDataProvider.ID
+    Public Property ID() As Integer
         Get
 
         End Get
@@ -30,7 +30,7 @@ Friend Class FiscalPeriod
 
         End Set
     End Property
-    Public Function SelectedItem() As Object Implements BELMEVEL.ILookupDataProvider.SelectedItem
+    Public Function SelectedItem() As Object
 
     End Function
 
@@ -81,7 +81,7 @@ Friend Class LedgerAddress
     End Sub
 #End Region
 
-    Public Function DataQuery(Optional ByVal LedgerID As Integer = 0, Optional ByVal IsSales As Boolean = False, Optional ByVal iRow As Integer = 0) As String Implements BELMEVEL.ILookupDataProvider.DataQuery
+    Public Function DataQuery() As String Implements BELMEVEL.ILookupDataProvider.DataQuery
         Dim lQuery As String
 
         ' The inner join drops ledgers without a matching address. The left joins keep addresses
@@ -105,7 +105,7 @@ Friend Class LedgerAddress
     ''' <summary>
     ''' The getter always returns 0. Only the setter stores mID, which SelectedItem returns.
     ''' </summary>
-    Public Property ID() As Integer Implements BELMEVEL.ILookupDataProvider.ID
+    Public Property ID() As Integer
         Get
         End Get
         Set(ByVal value As Integer)
@@ -113,7 +113,7 @@ Friend Class LedgerAddress
         End Set
     End Property
 
-    Public Function SelectedItem() As Object Implements BELMEVEL.ILookupDataProvider.SelectedItem
+    Public Function SelectedItem() As Object
         Return Me.mID
     End Function
 End Class

@@ -66,7 +66,7 @@ Public Class TCSDetails
 
 #End Region
 
-    Public Sub Load()
+    Public Sub Load() Implements ITCSDetails.Load
 
         Const Sql = "SELECT * FROM AdditionalInfoTCS"
         Dim da As New DataAccess
@@ -110,7 +110,7 @@ Public Class TCSDetails
     ''' <summary>
     ''' Fields become empty strings rather than Nothing, so a save straight after sends empty text.
     ''' </summary>
-    Public Sub Reset()
+    Public Sub Reset() Implements ITCSDetails.Reset
 
         mTaxAssessmentNumber = String.Empty
         mIncomeTaxCircle = String.Empty
@@ -120,7 +120,7 @@ Public Class TCSDetails
 
     End Sub
 
-    Public Sub Save()
+    Public Sub Save() Implements ITCSDetails.Save
         Dim da As New DataAccess
         Try
             da.ClearParams()

@@ -9,7 +9,7 @@ Imports Microsoft.SqlServer.Management.Common
 ''' </summary>
 Public Class UpdateChild
     Implements IDisposable
-    Dim childTree As Tree
+    Dim childTree As New Tree
     Dim cn As OleDbConnection
     Dim Sqlcn As SqlConnection
     Dim mIsFromMaster As Boolean

@@ -32,7 +32,7 @@ Public Class BaseUpdateData
     ''' <summary>
     ''' Source must be set before target, because each setter opens its connection immediately.
     ''' </summary>
-    Public Sub EstablishConnection()
+    Public Sub EstablishConnection() Implements IUpdateDatabase.EstablishConnection
         SourceConnectionString = RemoveProvider(gConfigOptions.Path)
 
         TargetConnectionString = RemoveProvider(DefaultMDBPath & "\saleDataUpdateModule\" & VersionName & "_TempFile.mdf")
@@ -41,7 +41,7 @@ Public Class BaseUpdateData
 
 #End Region
 
-    Public Property SourceConnectionString() As String
+    Public Property SourceConnectionString() As String Implements IUpdateDatabase.SourceConnectionString
         Get
             Return mSourceConnectionString
         End Get
@@ -57,7 +57,7 @@ Public Class BaseUpdateData
             cnSource.Open(mSourceConnectionString)
         End Set
     End Property
-    Public Property TargetConnectionString() As String
+    Public Property TargetConnectionString() As String Implements IUpdateDatabase.TargetConnectionString
         Get
             Return mTargetConnectionString
         End Get
@@ -124,7 +124,7 @@ Public Class BaseUpdateData
 
 #End Region
 
-    Public Overloads Property VersionNo() As String
+    Public Overloads Property VersionNo() As String Implements IUpdateDatabase.VersionNo
         Get
             Return mVersionNo
         End Get

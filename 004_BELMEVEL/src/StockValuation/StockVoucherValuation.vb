@@ -379,7 +379,7 @@ Public NotInheritable Class LastValueSummary
     End Function
 
 
-    Public Function Combine(ByVal other As LastValueSummary) As LastValueSummary
+    Public Overloads Function Combine(ByVal other As LastValueSummary) As LastValueSummary
         Return New LastValueSummary(_LastValue)
     End Function
 

@@ -117,7 +117,7 @@ Public NotInheritable Class DecimalAggregateSummary
     ''Returns: DecimalAggregateSummary object
     ''Purpose: Performs summary operations while filtering through the columns
     ''   
-    Public Function Combine(ByVal other As DecimalAggregateSummary) As DecimalAggregateSummary
+    Public Overloads Function Combine(ByVal other As DecimalAggregateSummary) As DecimalAggregateSummary
         ' Worked example: (count 2, min 1, max 5, sum 6) combined with (1, 3, 9, 9) gives (3, 1,
         ' 9, 15). A Decimal sum or Integer count past its range throws OverflowException.
         Return New DecimalAggregateSummary(_count + other._count, Math.Min(_min, other._min), Math.Max(_max, other._max), _sum + other._sum)
@@ -191,7 +191,7 @@ Public NotInheritable Class DateSummary
         Return Me.Combine(CType(other, DateSummary))
     End Function
 
-    Public Function Combine(ByVal other As DateSummary) As DateSummary
+    Public Overloads Function Combine(ByVal other As DateSummary) As DateSummary
         ' Worked example: a summary spanning 1 to 10 March combined with one spanning 5 to 20
         ' March spans 1 to 20 March, and the counts add.
         Return New DateSummary(_count + other._count, If(_min < other._min, _min, other._min), If(_max > other._max, _max, other._max))

@@ -11,7 +11,7 @@ Public Class frmAddressList
     Public iRow As Integer
     Private dv As DataView
     Private dt As DataTable
-    Private provider As ILookupDataProvider
+    Private provider As Object
     Private FormTitle As eFormTitle
 
     ''' <summary>
@@ -100,8 +100,6 @@ Public Class frmAddressList
     End Sub
 
     Private Sub frmAddressList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Runs the provider query with its default arguments; LedgerID, IsSales and iRow are not
-        ' passed.
         Me.dv = New DataView(cDBMisc.GetDataTableSQL(Me.provider.DataQuery))
         SetData()
     End Sub

@@ -1,0 +1,8 @@
+// Stand-in for Syncfusion.XlsIO.IApplication (Syncfusion XlsIO, not served): named by the Excel report
+// engine, which calls none of its members.
+namespace Syncfusion.XlsIO
+{
+    public interface IApplication
+    {
+    }
+}
