@@ -29,8 +29,7 @@ namespace ADODB
 
         public void Append(string Name, DataTypeEnum Type, int DefinedSize = 0, int Attrib = -1, object FieldValue = null)
         {
-            DataColumn column = recordset.Table.Columns.Add("c" + Count, Field.ClrType(Type));
-            column.Caption = Name;
+            DataColumn column = recordset.AddColumn(Name, Field.ClrType(Type));
             column.ExtendedProperties["size"] = DefinedSize;
         }
 

@@ -48,13 +48,13 @@ namespace ADODB
         public object Filter
         {
             get { return filter; }
-            set { filter = value ?? ""; ApplyView(); }
+            set { Flush(); filter = value ?? ""; ApplyView(); }
         }
 
         public string Sort
         {
             get { return sort; }
-            set { sort = value ?? ""; ApplyView(); }
+            set { Flush(); sort = value ?? ""; ApplyView(); }
         }
 
         internal DataTable Table { get { return table; } }
@@ -172,8 +172,7 @@ namespace ADODB
                     DataTable schema = reader.GetSchemaTable();
                     for (int i = 0; i < reader.FieldCount; i++)
                     {
-                        var column = table.Columns.Add("c" + i, reader.GetFieldType(i) ?? typeof(object));
-                        column.Caption = reader.GetName(i);
+                        DataColumn column = AddColumn(reader.GetName(i), reader.GetFieldType(i) ?? typeof(object));
                         DataRow info = schema != null ? schema.Rows[i] : null;
                         column.ExtendedProperties["identity"] = info != null && (Flag(info, "IsIdentity") || Flag(info, "IsAutoIncrement"));
                         column.ExtendedProperties["size"] = info != null && info["ColumnSize"] is int ? (int)info["ColumnSize"] : 0;
@@ -195,6 +194,15 @@ namespace ADODB
             sort = "";
             ApplyView();
             return affected;
+        }
+
+        /// <summary>Adds a column named as ADO names it (Caption); a blank or repeated name gets a unique ColumnName.</summary>
+        internal DataColumn AddColumn(string name, Type type)
+        {
+            string unique = name.Length > 0 && !table.Columns.Contains(name) ? name : name + "#" + table.Columns.Count;
+            DataColumn column = table.Columns.Add(unique, type);
+            column.Caption = name;
+            return column;
         }
 
         /// <summary>The SQL for an ADO source text and its command-type option (table name, procedure or text).</summary>
