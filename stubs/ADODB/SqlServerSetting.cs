@@ -15,16 +15,19 @@ namespace ADODB
         public const string EnvironmentVariable = "TPP_SQL_SERVER";
         /// <summary>appSettings key of the program's config file.</summary>
         public const string AppSettingKey = "SqlServer";
-        public const string DefaultDataSource = "127.0.0.1,14330";
+        /// <summary>The stand-in server's own port setting, used when the address is not set.</summary>
+        public const string PortVariable = "SQLSERVER_PORT";
 
-        /// <summary>"host,port" of the database stand-in: TPP_SQL_SERVER, else appSetting SqlServer, else 127.0.0.1,14330.</summary>
+        /// <summary>"host,port" of the database stand-in: TPP_SQL_SERVER, else appSetting SqlServer, else 127.0.0.1 and SQLSERVER_PORT or 14330.</summary>
         public static string DataSource
         {
             get
             {
                 string value = Environment.GetEnvironmentVariable(EnvironmentVariable);
                 if (string.IsNullOrEmpty(value)) value = ConfigurationManager.AppSettings[AppSettingKey];
-                return string.IsNullOrEmpty(value) ? DefaultDataSource : value;
+                if (!string.IsNullOrEmpty(value)) return value;
+                value = Environment.GetEnvironmentVariable(PortVariable);
+                return "127.0.0.1," + (string.IsNullOrEmpty(value) ? "14330" : value);
             }
         }
 
