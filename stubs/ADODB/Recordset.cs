@@ -94,15 +94,20 @@ namespace ADODB
             rows = new List<DataRow>();
         }
 
-        public void MoveFirst() { Flush(); position = 0; }
-        public void MoveLast() { Flush(); position = rows.Count - 1; }
-        public void MovePrevious() { Flush(); position = Math.Max(-1, position - 1); }
+        public void MoveFirst() { MoveTo(0); }
+        public void MoveLast() { MoveTo(rows.Count - 1); }
+        public void MovePrevious() { MoveTo(Math.Max(-1, position - 1)); }
 
         public void MoveNext()
         {
+            if (EOF && !stayOnNext) throw new InvalidOperationException("Either BOF or EOF is True, or the current record has been deleted.");
+            MoveTo(stayOnNext ? position : position + 1);
+        }
+
+        private void MoveTo(int record)
+        {
             Flush();
-            if (EOF) throw new InvalidOperationException("Either BOF or EOF is True, or the current record has been deleted.");
-            if (!stayOnNext) position++;
+            position = record;
             stayOnNext = false;
         }
 
