@@ -1,11 +1,9 @@
 using System;
 using System.Windows.Forms;
-using BELMEVEL.Windows;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using Microsoft.Win32;
 using Landevel.UI;
-using Landevel.Data;
 
 
 namespace BELMEVEL.UI

@@ -5,7 +5,6 @@ using Diagnostics = System.Diagnostics;
 using DrawingMode = System.Drawing.Drawing2D.CompositingMode;
 using BELMEVEL.PersonalKnowledge;
 using DevExpress.XtraEditors;
-using DevExpress.XtraEditors.Calendar;
 using DevExpress.Utils;
 
 #endregion

@@ -6,9 +6,7 @@ using Diagnostics = System.Diagnostics;
 using DrawingMode = System.Drawing.Drawing2D.CompositingMode;
 using BELMEVEL.PersonalKnowledge;
 using DevExpress.XtraEditors;
-using DevExpress.XtraEditors.Calendar;
 using DevExpress.Utils;
-using DevExpress.XtraEditors.Drawing;
 
 #endregion
 

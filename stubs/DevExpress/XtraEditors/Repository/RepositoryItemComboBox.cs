@@ -1,0 +1,24 @@
+// Stand-in for DevExpress.XtraEditors.Repository.RepositoryItemComboBox (DevExpress.XtraEditors):
+// the Properties of a ComboBoxEdit (items, sorting, whether text can be typed, rows shown).
+using DevExpress.XtraEditors.Controls;
+
+namespace DevExpress.XtraEditors.Repository
+{
+    public class RepositoryItemComboBox : RepositoryItemTextEdit
+    {
+        private bool sorted;
+        private TextEditStyles textEditStyle;
+        private int dropDownRows = 7;
+
+        public RepositoryItemComboBox() { Items = new ComboBoxItemCollection(); }
+
+        public ComboBoxItemCollection Items { get; private set; }
+        public bool Sorted { get { return sorted; } set { sorted = value; OnPropertiesChanged(); } }
+        public TextEditStyles TextEditStyle { get { return textEditStyle; } set { textEditStyle = value; OnPropertiesChanged(); } }
+        public int DropDownRows { get { return dropDownRows; } set { dropDownRows = value; OnPropertiesChanged(); } }
+        public bool ImmediatePopup { get; set; }
+        public bool CaseSensitiveSearch { get; set; }
+        public bool AutoComplete { get; set; } = true;
+        public int PopupWidth { get; set; }
+    }
+}

@@ -1,0 +1,26 @@
+// Stand-in for DevExpress.XtraEditors.SimpleButton (DevExpress.XtraEditors): a Button whose
+// Appearance colours/font are applied; the look settings are stored.
+using System;
+using DevExpress.LookAndFeel;
+using DevExpress.Utils;
+using DevExpress.XtraEditors.Controls;
+
+namespace DevExpress.XtraEditors
+{
+    public class SimpleButton : System.Windows.Forms.Button
+    {
+        public SimpleButton()
+        {
+            LookAndFeel = new UserLookAndFeel();
+            Appearance = new AppearanceObject();
+            Appearance.Changed += delegate { EditorAppearance.Apply(this, Appearance); };
+        }
+
+        public new AppearanceObject Appearance { get; private set; }
+        public UserLookAndFeel LookAndFeel { get; private set; }
+        public BorderStyles ButtonStyle { get; set; }
+        public ImageLocation ImageLocation { get; set; }
+        public bool AllowFocus { get; set; } = true;
+        public string ToolTip { get; set; }
+    }
+}
