@@ -16,9 +16,9 @@ public class SeparatorLabel : Label {
 	/// </summary>
 	public Color LineColor {
 		[MethodImpl(MethodImplOptions.NoInlining)]
-		get { return Color.Empty; }
+		get { return mLineColor; }
 		[MethodImpl(MethodImplOptions.NoInlining)]
-		set {}
+		set { mLineColor = value; Invalidate(); }
 	}
 	#endregion
 
@@ -32,6 +32,18 @@ public class SeparatorLabel : Label {
 	/// </summary>
 	[MethodImpl(MethodImplOptions.NoInlining)]
 	protected override void OnPaint(PaintEventArgs e) {
+		base.OnPaint(e);
+		// A tall label gets a vertical line down its middle; a wide one a horizontal line through
+		// its middle, after the text.
+		using (Pen p = new Pen(mLineColor.IsEmpty ? SystemColors.ControlDark : mLineColor)) {
+			if (Height > Width) {
+				e.Graphics.DrawLine(p, Width / 2, 0, Width / 2, Height);
+			} else {
+				int x = string.IsNullOrEmpty(Text) ? 0 : TextRenderer.MeasureText(e.Graphics, Text, Font).Width + 2;
+				if (x < Width)
+					e.Graphics.DrawLine(p, x, Height / 2, Width, Height / 2);
+			}
+		}
 	}
 	#endregion
 }

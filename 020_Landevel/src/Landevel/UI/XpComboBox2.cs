@@ -27,15 +27,21 @@ namespace Landevel.UI
 
         [MethodImpl(MethodImplOptions.NoInlining)]
         protected virtual void OnProcessTabKey(bool forward) {
+            if (processTabKeyHandler != null)
+                processTabKeyHandler(forward);
         }
         
         /// <summary>
-        /// Returning true marks keyData as handled; the base implementation is what passes the key
-        /// up to the parent for Tab and arrow navigation.
+        /// Tab is taken only while a ProcessTabKey handler is attached; the base implementation
+        /// passes other keys up to the parent for Tab and arrow navigation.
         /// </summary>
         [MethodImpl(MethodImplOptions.NoInlining)]
         protected override bool ProcessDialogKey(Keys keyData) {
-            return false;
+            if ((keyData == Keys.Tab || keyData == (Keys.Tab | Keys.Shift)) && processTabKeyHandler != null) {
+                OnProcessTabKey(keyData == Keys.Tab);
+                return true;
+            }
+            return base.ProcessDialogKey(keyData);
         }
 
         #endregion Methods 
@@ -45,13 +51,13 @@ namespace Landevel.UI
         [Category("Appearance")]
         public bool EnableTheme {
             [MethodImpl(MethodImplOptions.NoInlining)]
-            get { return false; }            
+            get { return LookAndFeel.UseWindowsXPTheme; }
             [MethodImpl(MethodImplOptions.NoInlining)]
-            set {}
+            set { LookAndFeel.UseWindowsXPTheme = value; }
         }
         public bool UseTheme {
             [MethodImpl(MethodImplOptions.NoInlining)]
-            get {return false;}
+            get {return EnableTheme;}
         }
 
         /// <summary>
@@ -62,9 +68,9 @@ namespace Landevel.UI
         [Category("Behavior")]
         public bool AutoAppend {
             [MethodImpl(MethodImplOptions.NoInlining)]
-            get { return false; }
+            get { return mAutoAppend; }
             [MethodImpl(MethodImplOptions.NoInlining)]
-            set {}
+            set { mAutoAppend = value; }
         }
 
         // Public Properties (4) 
@@ -72,25 +78,25 @@ namespace Landevel.UI
         public int ItemHeight
         {
             [MethodImpl(MethodImplOptions.NoInlining)]
-            get { return 0; }
+            get { return mItemHeight; }
             [MethodImpl(MethodImplOptions.NoInlining)]
-            set { }
+            set { mItemHeight = value; }
         }
 
         public int DropDownWidth
         {
             [MethodImpl(MethodImplOptions.NoInlining)]
-            get { return 0; }
+            get { return mDropDownWidth; }
             [MethodImpl(MethodImplOptions.NoInlining)]
-            set { }
+            set { mDropDownWidth = value; if (value > 0) base.DropDownWidth = value; }
         }
 
         public int MaxDropDownItems
         {
             [MethodImpl(MethodImplOptions.NoInlining)]
-            get { return 0; }
+            get { return mMaxDropDownItems; }
             [MethodImpl(MethodImplOptions.NoInlining)]
-            set { }
+            set { mMaxDropDownItems = value; Properties.DropDownRows = value; }
         }
 
         /// <summary>
@@ -99,7 +105,7 @@ namespace Landevel.UI
         /// </summary>
         public ComboBoxItemCollection Items {
             [MethodImpl(MethodImplOptions.NoInlining)]
-            get { return null;}
+            get { return Properties.Items;}
         }
 
         #endregion Properties 
@@ -112,9 +118,9 @@ namespace Landevel.UI
         /// </summary>
         public event ProcessTabKeyEventHandler ProcessTabKey {
             [MethodImpl(MethodImplOptions.NoInlining|MethodImplOptions.Synchronized)]
-            add {}
+            add { processTabKeyHandler += value; }
             [MethodImpl(MethodImplOptions.NoInlining|MethodImplOptions.Synchronized)]
-            remove {}
+            remove { processTabKeyHandler -= value; }
         }
         
         #endregion Events 

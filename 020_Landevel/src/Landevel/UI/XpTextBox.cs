@@ -154,8 +154,9 @@ namespace Landevel.UI
 		#region Handle key down events - capture alt keys
 
 		/// <summary>
-		/// Tab and Shift+Tab are always reported as handled, so the form never moves focus from
-		/// here. The event fires only on WM_KEYDOWN, so one press gives one call.
+		/// Tab and Shift+Tab are reported as handled while a ProcessTabKey handler is attached;
+		/// otherwise the form moves the focus. The event fires only on WM_KEYDOWN, so one press
+		/// gives one call.
 		/// </summary>
 		protected override bool ProcessCmdKey(ref Message msg, Keys keyData)
 		{
@@ -165,6 +166,8 @@ namespace Landevel.UI
 			{
 				case Keys.Tab:
 				case Keys.Tab | Keys.Shift:
+					if (ProcessTabKey == null)
+						break;
 					if (msg.Msg == WM_KEYDOWN)
 					{
 						// forward is true for Tab and false for Shift+Tab.

@@ -66,8 +66,11 @@ namespace Landevel.UI
                 }
 
                 // Assigning Text goes through the overridden setter, so the result is filtered
-                // again by ValidText.
-                this.Text = this.Text.Insert(base.SelectionStart, newKey.ToString());
+                // again by ValidText; the key is then handled and the caret put after it.
+                int caret = base.SelectionStart;
+                this.Text = this.Text.Insert(caret, newKey.ToString());
+                base.SelectionStart = caret + 1;
+                e.Handled = true;
             }
         }
 
@@ -119,8 +122,7 @@ namespace Landevel.UI
 
         /// <summary>
         /// Keeps letters, digits, punctuation, symbols, line feed and space, but not comma, plus or
-        /// apostrophe. Leading and repeated spaces are dropped. All letters are upper-cased when
-        /// proper case is on. Sets the caret as a side effect, even for clipboard text.
+        /// apostrophe. Leading and repeated spaces are dropped. Sets the caret as a side effect, even for clipboard text.
         /// </summary>
         private string ValidText(string value)
         {
@@ -147,9 +149,6 @@ namespace Landevel.UI
                   if (c == ' ' && lastChars.Peek() == ' ')
                     continue;
               }
-
-              if (mProperCase)
-                c = Char.ToUpper(c);
 
               if (lastChars.Count == 0 && c == ' ')
               {
