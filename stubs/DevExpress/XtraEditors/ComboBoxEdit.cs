@@ -27,6 +27,8 @@ namespace DevExpress.XtraEditors
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Content)]
         public RepositoryItemComboBox Properties { get { return properties; } }
         public UserLookAndFeel LookAndFeel { get; private set; }
+        /// <summary>The editor's appearance (its Properties.Appearance).</summary>
+        public DevExpress.Utils.AppearanceObject Appearance { get { return Properties.Appearance; } }
         public event EventHandler EditValueChanged;
         public string ErrorText { get; set; }
 

@@ -12,6 +12,9 @@ namespace DevExpress.XtraEditors
     public class LookUpEdit : ComboBox
     {
         private readonly RepositoryItemLookUpEdit properties = new RepositoryItemLookUpEdit();
+        private object editValue;
+        private object boundSource;
+        private string boundDisplay = "", boundValue = "";
 
         public LookUpEdit()
         {
@@ -23,17 +26,29 @@ namespace DevExpress.XtraEditors
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Content)]
         public RepositoryItemLookUpEdit Properties { get { return properties; } }
         public UserLookAndFeel LookAndFeel { get; private set; }
+        /// <summary>The editor's appearance (its Properties.Appearance).</summary>
+        public DevExpress.Utils.AppearanceObject Appearance { get { return Properties.Appearance; } }
         public event EventHandler EditValueChanged;
         public string ErrorText { get; set; }
 
+        /// <summary>
+        /// The selected row's ValueMember value; a value not (yet) in the list is kept and given
+        /// back, as the editor keeps its value apart from its list.
+        /// </summary>
         public virtual object EditValue
         {
-            get { return string.IsNullOrEmpty(properties.ValueMember) ? SelectedItem : SelectedValue; }
+            get
+            {
+                if (SelectedIndex < 0) return editValue;
+                return string.IsNullOrEmpty(ValueMember) ? SelectedItem : SelectedValue;
+            }
             set
             {
+                editValue = value;
                 if (value == null || value is DBNull) SelectedIndex = -1;
-                else if (string.IsNullOrEmpty(properties.ValueMember)) SelectedItem = value;
+                else if (string.IsNullOrEmpty(ValueMember)) SelectedItem = value;
                 else SelectedValue = value;
+                if (SelectedIndex < 0) EditValueChanged?.Invoke(this, EventArgs.Empty);
             }
         }
 
@@ -46,8 +61,13 @@ namespace DevExpress.XtraEditors
 
         protected virtual void ApplyProperties()
         {
-            if (!ReferenceEquals(DataSource, properties.DataSource) || DisplayMember != properties.DisplayMember || ValueMember != properties.ValueMember)
+            // Rebound only when the Properties' own data settings changed, so a list bound
+            // directly through DataSource stays.
+            if (!ReferenceEquals(boundSource, properties.DataSource) || boundDisplay != properties.DisplayMember || boundValue != properties.ValueMember)
             {
+                boundSource = properties.DataSource;
+                boundDisplay = properties.DisplayMember;
+                boundValue = properties.ValueMember;
                 DataSource = null;
                 DisplayMember = properties.DisplayMember;
                 ValueMember = properties.ValueMember;

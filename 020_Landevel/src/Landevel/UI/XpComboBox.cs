@@ -24,7 +24,7 @@ namespace Landevel.UI
             properties.PropertiesChanged += delegate
             {
                 Sorted = properties.Sorted;
-                DropDownStyle = properties.TextEditStyle == TextEditStyles.Standard ? ComboBoxStyle.DropDown : ComboBoxStyle.DropDownList;
+                DropDownStyle = properties.TextEditStyle == TextEditStyles.Standard ? System.Windows.Forms.ComboBoxStyle.DropDown : System.Windows.Forms.ComboBoxStyle.DropDownList;
                 if (properties.DropDownRows > 0) MaxDropDownItems = properties.DropDownRows;
             };
             SelListArrowColors = new XpComboArrowColors();

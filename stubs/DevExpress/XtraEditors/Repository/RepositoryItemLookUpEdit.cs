@@ -23,6 +23,8 @@ namespace DevExpress.XtraEditors.Repository
         public bool ShowFooter { get; set; } = true;
         public int PopupWidth { get; set; }
         public TextEditStyles TextEditStyle { get; set; }
+        public bool ImmediatePopup { get; set; }
+        public bool AutoExpandAllNodes { get; set; }
 
         /// <summary>The value of field fieldName in row rowIndex of the data source.</summary>
         public object GetDataSourceValue(string fieldName, int rowIndex)

@@ -1,0 +1,11 @@
+namespace Landevel.UI
+{
+    /// <summary>
+    /// Drawing style of an XpButton2.
+    /// </summary>
+    public enum XpButtonStyle
+    {
+        Default,
+        Flat
+    }
+}
