@@ -108,5 +108,8 @@ namespace Landevel.UI
 
         #endregion Handle key down events - capture alt keys
 
+        /// <summary>The member items are compared by (stored).</summary>
+        public string CompareMember { get; set; }
+
     }
 }

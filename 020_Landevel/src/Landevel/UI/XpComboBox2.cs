@@ -108,6 +108,24 @@ namespace Landevel.UI
             get { return Properties.Items;}
         }
 
+        /// <summary>Style as DropDownList lets the user only pick from the list.</summary>
+        public ComboBoxStyle Style {
+            get { return Properties.TextEditStyle == TextEditStyles.Standard ? ComboBoxStyle.DropDown : ComboBoxStyle.DropDownList; }
+            set { Properties.TextEditStyle = value == ComboBoxStyle.DropDown ? TextEditStyles.Standard : TextEditStyles.DisableTextEditor; }
+        }
+
+        /// <summary>The text colour (ForeColor).</summary>
+        public System.Drawing.Color TextColor { get { return ForeColor; } set { ForeColor = value; } }
+
+        /// <summary>The selected item (EditValue).</summary>
+        public object Value { get { return EditValue; } set { EditValue = value; } }
+
+        public char AddItemSeparator { get; set; }
+        public bool OldSchoolColor { get; set; }
+        public bool Rounded { get; set; }
+        public string ToolTip { get; set; }
+        public System.Drawing.Image Image { get; set; }
+
         #endregion Properties 
 
         #region Events

@@ -49,6 +49,9 @@ namespace Landevel.UI
             }
         }
 
+        /// <summary>Colour of the frame (look only, stored).</summary>
+        public System.Drawing.Color BorderColor { get; set; }
+
         #endregion
 
     }

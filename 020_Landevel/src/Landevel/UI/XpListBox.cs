@@ -102,6 +102,14 @@ namespace Landevel.UI
 
 
         #endregion Handle key down events - capture alt keys
+
+		/// <summary>How selected items are identified when several are selected.</summary>
+		public enum MultiSelectType { Index, String }
+
+		/// <summary>Colour of selected items when several are selected (look only, stored).</summary>
+		public System.Drawing.Color MultiSelectColor { get; set; }
+
+		public MultiSelectType SelectionType { get; set; }
 		
 	}
 }

@@ -224,6 +224,45 @@ namespace Landevel.UI
 
 		#endregion Process dialog keys
 
+		#region Settings the screens use
+
+		/// <summary>What the box holds; Numeric lets only digits, the point and minus be typed.</summary>
+		public enum TextBoxDataType { Text, Numeric }
+
+		public TextBoxDataType DataType { get; set; }
+
+		/// <summary>Whether entering the box selects its whole text.</summary>
+		public bool OnFocusSelectAll { get; set; }
+
+		public bool AdjustSelectionWhenLostFocus { get; set; }
+
+		public int MaximumLength { get; set; }
+
+		private XpUpDown prefixUpDown;
+
+		/// <summary>The navigator beside the field; it moves the focus from this field.</summary>
+		public XpUpDown PrefixUpDown
+		{
+			get { return prefixUpDown; }
+			set { prefixUpDown = value; if (value != null) value.Owner = this; }
+		}
+
+		protected override void OnEnter(EventArgs e)
+		{
+			base.OnEnter(e);
+			if (OnFocusSelectAll)
+				SelectAll();
+		}
+
+		protected override void OnKeyPress(KeyPressEventArgs e)
+		{
+			if (DataType == TextBoxDataType.Numeric && !char.IsControl(e.KeyChar) && !char.IsDigit(e.KeyChar) && e.KeyChar != '.' && e.KeyChar != '-')
+				e.Handled = true;
+			base.OnKeyPress(e);
+		}
+
+		#endregion
+
 
 	}
 }

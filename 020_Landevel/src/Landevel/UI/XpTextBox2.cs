@@ -173,5 +173,74 @@ namespace Landevel.UI
 
         }
         #endregion
+
+        #region Values and settings the screens use
+
+        private System.Drawing.Color colorBeforeFocus;
+
+        /// <summary>The number typed (0 when the text is not a number); setting it writes the text.</summary>
+        public object Value
+        {
+            get { decimal d; return decimal.TryParse(Text, out d) ? d : 0m; }
+            set { Text = value == null || value is System.DBNull ? "" : System.Convert.ToString(value); }
+        }
+
+        /// <summary>
+        /// True when the text matches Mask taken as a regular expression for the whole text (or
+        /// when there is no Mask) and, unless AllowNegative, is not a negative number.
+        /// </summary>
+        public bool MatchExpression()
+        {
+            decimal d;
+            if (!AllowNegative && decimal.TryParse(Text, out d) && d < 0)
+                return false;
+            string pattern = Mask as string;
+            return string.IsNullOrEmpty(pattern) || System.Text.RegularExpressions.Regex.IsMatch(Text, "^(?:" + pattern + ")$");
+        }
+
+        /// <summary>Back colour while the box has the focus (none when empty).</summary>
+        public System.Drawing.Color OnFocusBackColor { get; set; }
+
+        protected override void OnEnter(System.EventArgs e)
+        {
+            base.OnEnter(e);
+            if (!OnFocusBackColor.IsEmpty)
+            {
+                colorBeforeFocus = BackColor;
+                BackColor = OnFocusBackColor;
+            }
+        }
+
+        protected override void OnLeave(System.EventArgs e)
+        {
+            base.OnLeave(e);
+            if (!OnFocusBackColor.IsEmpty && !colorBeforeFocus.IsEmpty)
+                BackColor = colorBeforeFocus;
+        }
+
+        public object Mask { get; set; }
+        public bool AllowNegative { get; set; }
+        public bool AllowSpace { get; set; }
+        public object Context { get; set; }
+        public object CurrentValue { get; set; }
+        public object DefaultValue { get; set; }
+        public object NullableValue { get; set; }
+        public object ValueType { get; set; }
+        public System.Drawing.Color NullTextColor { get; set; }
+        public double NumericValue1 { get; set; }
+        public double NumericValue2 { get; set; }
+        public double NumericValue3 { get; set; }
+        public string PromptCharacter { get; set; }
+        public string TextValue1 { get; set; }
+        public string TextValue2 { get; set; }
+        public System.DateTime TimeValue { get; set; }
+        public System.Drawing.Color WatermarkColor { get; set; }
+        public string WatermarkText { get; set; }
+        public string ToolTip { get; set; }
+        public object AssociatedLabel { get; set; }
+        public System.Drawing.Color DisabledBackColor { get; set; }
+        public System.Drawing.Color DisabledForeColor { get; set; }
+
+        #endregion
     }
 }

@@ -32,6 +32,7 @@ namespace Landevel.UI
             : base()
         {
             mFilterKeyStokes = true;
+            properties.PropertiesChanged += delegate { if (properties.MaxLength > 0) MaxLength = properties.MaxLength; };
         }
 
         protected override void OnValidating(CancelEventArgs e)
@@ -119,6 +120,76 @@ namespace Landevel.UI
               base.Text = ValidText(value);
           }
         }
+
+        #region Settings the screens use
+
+        private readonly DevExpress.XtraEditors.Repository.RepositoryItemTextEdit properties = new DevExpress.XtraEditors.Repository.RepositoryItemTextEdit();
+        private object dataSource;
+        private string autoCompleteField;
+
+        /// <summary>DevExpress-style settings; MaxLength here is the box's MaxLength.</summary>
+        [DesignerSerializationVisibility(DesignerSerializationVisibility.Content)]
+        public DevExpress.XtraEditors.Repository.RepositoryItemTextEdit Properties
+        {
+            get { return properties; }
+        }
+
+        /// <summary>Rows (DataRow[], DataTable or DataView) whose AutoCompleteField values are suggested while typing.</summary>
+        public object DataSource
+        {
+            get { return dataSource; }
+            set { dataSource = value; FillAutoComplete(); }
+        }
+
+        public string AutoCompleteField
+        {
+            get { return autoCompleteField; }
+            set { autoCompleteField = value; FillAutoComplete(); }
+        }
+
+        private void FillAutoComplete()
+        {
+            if (dataSource == null || string.IsNullOrEmpty(autoCompleteField)) return;
+            System.Collections.IEnumerable rows = dataSource as System.Collections.IEnumerable;
+            if (dataSource is System.Data.DataTable) rows = ((System.Data.DataTable)dataSource).Rows;
+            AutoCompleteStringCollection list = new AutoCompleteStringCollection();
+            foreach (object r in rows)
+            {
+                System.Data.DataRow row = r as System.Data.DataRow ?? (r as System.Data.DataRowView)?.Row;
+                if (row != null && row.Table.Columns.Contains(autoCompleteField) && !(row[autoCompleteField] is DBNull))
+                    list.Add(Convert.ToString(row[autoCompleteField]));
+            }
+            AutoCompleteCustomSource = list;
+            AutoCompleteSource = AutoCompleteSource.CustomSource;
+            AutoCompleteMode = AutoCompleteMode.SuggestAppend;
+        }
+
+        public string FilterKey { get; set; }
+        public bool ShowFocus { get; set; }
+        public bool UseDefaultValidation { get; set; }
+        public string ToolTip { get; set; }
+        public bool TabKeyProcess { get; set; }
+        public int Flags { get; set; }
+        public bool XAllowSpace { get; set; }
+        public bool XDisplayMessage { get; set; }
+        public bool XDoNotAllowDots { get; set; }
+        public bool XDoNotAllowDoubleQuote { get; set; }
+        public bool XDoNotAllowSingleQuote { get; set; }
+        public bool XFillZeros { get; set; }
+        public string XMandatoryField { get; set; }
+        public string XWhatsThisText { get; set; }
+        public int XWidth { get; set; }
+        public object CustomFormex_Cancel { get; set; }
+        public object CustomFormex_ContextSensitiveUC { get; set; }
+        public object CustomFormex_EntryUC { get; set; }
+        public object CustomFormex_OK { get; set; }
+        public object CustomFormex_PopupTextBoxFilter { get; set; }
+        public object CustomFormex_SelectedUCControl { get; set; }
+        public object CustomFormex_BELMEVELForm { get; set; }
+        public object CustomFormex_BELMEVELTabIndex { get; set; }
+        public object CustomFormex_XMLTABs { get; set; }
+
+        #endregion
 
         /// <summary>
         /// Keeps letters, digits, punctuation, symbols, line feed and space, but not comma, plus or

@@ -92,6 +92,47 @@ namespace Landevel.UI
             }
         }
 
+        #region Settings the screens use
+
+        /// <summary>Kinds of number the box is for (stored).</summary>
+        [Flags]
+        public enum Formats { None = 0, Numeric = 1, FloatingPoint = 2 }
+
+        /// <summary>Typed letters are upper-cased.</summary>
+        public bool AutoUpperCase
+        {
+            get { return CharacterCasing == CharacterCasing.Upper; }
+            set { CharacterCasing = value ? CharacterCasing.Upper : CharacterCasing.Normal; }
+        }
+
+        /// <summary>Hint shown while the box is empty (the editor's NullText).</summary>
+        public string CueText
+        {
+            get { return Properties.NullText; }
+            set { Properties.NullText = value; }
+        }
+
+        public System.Drawing.Color BorderColor { get; set; }
+        public System.Drawing.Color FocusedColor { get; set; }
+        public System.Drawing.Color LostFocusColor { get; set; }
+        public System.Drawing.Color TypingColor { get; set; }
+        public object CurrentAutoCompleteList { get; set; }
+        public bool RestrictSpace { get; set; }
+        public int DecimalPlaces { get; set; }
+        public Formats Format { get; set; }
+        public FilterType Filter { get; set; }
+        public bool XAllowSpace { get; set; }
+        public bool XDisplayMessage { get; set; }
+        public bool XDoNotAllowDots { get; set; }
+        public bool XDoNotAllowDoubleQuote { get; set; }
+        public bool XDoNotAllowSingleQuote { get; set; }
+        public bool XFillZeros { get; set; }
+        public string XMandatoryField { get; set; }
+        public string XWhatsThisText { get; set; }
+        public int XWidth { get; set; }
+
+        #endregion
+
         /// <summary>
         /// Returns the input as given, with no filtering or caret change.
         /// </summary>

@@ -20,5 +20,8 @@ namespace DevExpress.XtraEditors.Repository
         public bool CaseSensitiveSearch { get; set; }
         public bool AutoComplete { get; set; } = true;
         public int PopupWidth { get; set; }
+        // Set by the program's combo editors on these Properties (stored).
+        public System.Drawing.Color BeforeEnterBackColor { get; set; }
+        public System.Drawing.Color BeforeLeaveBackColor { get; set; }
     }
 }

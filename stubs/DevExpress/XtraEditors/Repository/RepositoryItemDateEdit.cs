@@ -16,5 +16,8 @@ namespace DevExpress.XtraEditors.Repository
         public bool ShowClear { get; set; } = true;
         public DefaultBoolean VistaDisplayMode { get; set; }
         public DefaultBoolean VistaEditTime { get; set; }
+        // Set by the program's date editors on these Properties (stored).
+        public string CustomFormat { get; set; }
+        public object PickDate { get; set; }
     }
 }
