@@ -4,7 +4,7 @@ using DevExpress.XtraEditors.Controls;
 
 namespace DevExpress.XtraEditors.Repository
 {
-    public class RepositoryItemComboBox : RepositoryItemTextEdit
+    public class RepositoryItemComboBox : RepositoryItemButtonEdit
     {
         private bool sorted;
         private TextEditStyles textEditStyle;
@@ -14,7 +14,7 @@ namespace DevExpress.XtraEditors.Repository
 
         public ComboBoxItemCollection Items { get; private set; }
         public bool Sorted { get { return sorted; } set { sorted = value; OnPropertiesChanged(); } }
-        public TextEditStyles TextEditStyle { get { return textEditStyle; } set { textEditStyle = value; OnPropertiesChanged(); } }
+        public new TextEditStyles TextEditStyle { get { return textEditStyle; } set { textEditStyle = value; OnPropertiesChanged(); } }
         public int DropDownRows { get { return dropDownRows; } set { dropDownRows = value; OnPropertiesChanged(); } }
         public bool ImmediatePopup { get; set; }
         public bool CaseSensitiveSearch { get; set; }

@@ -5,7 +5,7 @@ using DevExpress.Utils;
 
 namespace DevExpress.XtraEditors.Repository
 {
-    public class RepositoryItemDateEdit : RepositoryItemTextEdit
+    public class RepositoryItemDateEdit : RepositoryItemButtonEdit
     {
         public RepositoryItemDateEdit() { CalendarTimeProperties = new RepositoryItemTextEdit(); }
 

@@ -5,7 +5,7 @@ using DevExpress.XtraEditors.Controls;
 
 namespace DevExpress.XtraEditors.Repository
 {
-    public class RepositoryItemLookUpEdit : RepositoryItemTextEdit
+    public class RepositoryItemLookUpEdit : RepositoryItemButtonEdit
     {
         private object dataSource;
         private string displayMember = "", valueMember = "";
@@ -22,7 +22,6 @@ namespace DevExpress.XtraEditors.Repository
         public bool ShowHeader { get; set; } = true;
         public bool ShowFooter { get; set; } = true;
         public int PopupWidth { get; set; }
-        public TextEditStyles TextEditStyle { get; set; }
         public bool ImmediatePopup { get; set; }
         public bool AutoExpandAllNodes { get; set; }
 

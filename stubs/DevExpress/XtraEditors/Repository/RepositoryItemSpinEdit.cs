@@ -2,7 +2,7 @@
 // the Properties of a SpinEdit (range, step, whether fractions are allowed).
 namespace DevExpress.XtraEditors.Repository
 {
-    public class RepositoryItemSpinEdit : RepositoryItemTextEdit
+    public class RepositoryItemSpinEdit : RepositoryItemButtonEdit
     {
         private decimal minValue, maxValue, increment = 1;
         private bool isFloatValue = true;

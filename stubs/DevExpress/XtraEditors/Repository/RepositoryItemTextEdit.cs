@@ -28,5 +28,6 @@ namespace DevExpress.XtraEditors.Repository
         public FormatInfo EditFormat { get; private set; }
         public bool HideSelection { get; set; } = true;
         public bool AllowNullInput { get; set; }
+        public int EditValueChangedDelay { get; set; }
     }
 }

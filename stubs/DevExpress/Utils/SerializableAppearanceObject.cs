@@ -1,0 +1,7 @@
+// Stand-in for DevExpress.Utils.SerializableAppearanceObject (DevExpress.Utils).
+namespace DevExpress.Utils
+{
+    public class SerializableAppearanceObject : AppearanceObject
+    {
+    }
+}
