@@ -304,7 +304,7 @@ Public Class Voucher
 
     <Description("Custom Objects")> _
     <Browsable(True)> _
-    Public Property CustomObjects As CustomObjectDictionary Implements IVoucher.CustomObjects
+    Public Property CustomObjects As CustomObjectDictionary
 
     <Description("")> _
     <Browsable(True)> _
@@ -945,7 +945,7 @@ Public Class Voucher
 #End Region
 
 #Region "IBaseTransaction Properties"
-    Public Property EntryStyle() As eEntryStyle Implements IBaseTransaction.EntryStyle
+    Public Property EntryStyle() As eEntryStyle Implements IVoucher.EntryStyle
         Get
             Return eEntryStyle.Default
         End Get
@@ -954,13 +954,13 @@ Public Class Voucher
         End Set
     End Property
 
-    Public ReadOnly Property View() As IVoucherView Implements IBaseTransaction.View
+    Public ReadOnly Property View() As IVoucherView Implements IVoucher.View
         Get
             Return m_View
         End Get
     End Property
 
-    Public ReadOnly Property PendingAmount() As Decimal Implements IBaseTransaction.PendingAmount
+    Public ReadOnly Property PendingAmount() As Decimal Implements IVoucher.PendingAmount
         Get
             Return 0
         End Get
@@ -969,7 +969,7 @@ Public Class Voucher
 #End Region
 
 #Region "IEntity Properties"
-    Public Property PrimaryKeyID() As Integer Implements IEntity.PrimaryKeyID
+    Public Property PrimaryKeyID() As Integer Implements IVoucher.PrimaryKeyID
         Get
             ' PrimaryKeyID reads and writes the Protected ID field. Subclasses that assign ID
             ' directly change the key, and no notice is raised either way.
@@ -987,7 +987,7 @@ Public Class Voucher
     Private _IsDeclared As Boolean
     <Description("IsDeclared")> _
     <Browsable(True)> _
-    Public Property IsCSTDelcaredGoodsSales() As Boolean Implements IMasterEntity.IsCSTDelcaredGoodsSales
+    Public Property IsCSTDelcaredGoodsSales() As Boolean Implements IVoucher.IsCSTDelcaredGoodsSales
         Get
             Return Me._IsDeclared
         End Get
@@ -997,7 +997,7 @@ Public Class Voucher
         End Set
     End Property
 
-    Public ReadOnly Property Action() As String Implements IMasterEntity.Action
+    Public ReadOnly Property Action() As String Implements IVoucher.Action
         Get
             Return m_Action
         End Get
@@ -1005,7 +1005,7 @@ Public Class Voucher
 
     <Browsable(True)> _
     <Description("")> _
-    Public Property AlterID() As String Implements IMasterEntity.AlterID
+    Public Property AlterID() As String Implements IVoucher.AlterID
         Get
             Return Alter_ID
         End Get
@@ -1016,7 +1016,7 @@ Public Class Voucher
     End Property
 
     Dim PEffectiveDate As Date
-    Public Property EffectiveDate() As Date Implements IMasterEntity.EffectiveDate
+    Public Property EffectiveDate() As Date Implements IVoucher.EffectiveDate
         Get
             Return PEffectiveDate
         End Get
@@ -1029,7 +1029,7 @@ Public Class Voucher
     Private m_Guid As String
     <Browsable(True)> _
     <Description("")> _
-    Public Property Guid() As String Implements IMasterEntity.Guid
+    Public Property Guid() As String Implements IVoucher.Guid
         Get
             Return m_Guid
         End Get
@@ -1042,7 +1042,7 @@ Public Class Voucher
     Private m_IsCancelled As Boolean
     <Browsable(True)> _
     <Description("")> _
-    Public Property IsCancelled() As Boolean Implements IMasterEntity.IsCancelled
+    Public Property IsCancelled() As Boolean Implements IVoucher.IsCancelled
         Get
             Return m_IsCancelled
         End Get
@@ -1055,7 +1055,7 @@ Public Class Voucher
     Dim m_IsInvoice As Boolean
     <Browsable(True)> _
     <Description("")> _
-    Public Property IsInvoice() As Boolean Implements IMasterEntity.IsInvoice
+    Public Property IsInvoice() As Boolean Implements IVoucher.IsInvoice
         Get
             Return m_IsInvoice
         End Get
@@ -1068,7 +1068,7 @@ Public Class Voucher
     Dim m_IsOptional As Boolean
     <Browsable(True)> _
     <Description("Determines whether ledger is optional or not.")> _
-    Public Property IsOptional() As Boolean Implements IMasterEntity.IsOptional
+    Public Property IsOptional() As Boolean Implements IVoucher.IsOptional
         Get
             Return m_IsOptional
         End Get
@@ -1093,7 +1093,7 @@ Public Class Voucher
     Private _Narration As String
     <Description("")> _
     <Browsable(True)> _
-    Public Property Narration() As String Implements IMasterEntity.Narration
+    Public Property Narration() As String Implements IVoucher.Narration
         Get
             Return _Narration
         End Get
@@ -1110,7 +1110,7 @@ Public Class Voucher
     ''' <value>String</value>
     <Browsable(False)> _
     <Description("")> _
-    Public Property RemoteID() As String Implements IMasterEntity.RemoteID
+    Public Property RemoteID() As String Implements IVoucher.RemoteID
         Get
             Return strRemoteID
         End Get
@@ -1128,7 +1128,7 @@ Public Class Voucher
     ''' <remarks>Default value is False</remarks>
     <Browsable(True)> _
     <Description("")> _
-    Public Property UseForGainLoss() As Boolean Implements IMasterEntity.UseForGainLoss
+    Public Property UseForGainLoss() As Boolean Implements IVoucher.UseForGainLoss
         Get
             Return m_UseForGainLoss
         End Get
@@ -1141,7 +1141,7 @@ Public Class Voucher
     Dim m_UseTrackingNumber As Boolean
     <Browsable(True)> _
     <Description("Determines whether this voucher class uses tracking number or not.")> _
-    Public Property UseTrackingNumber() As Boolean Implements IMasterEntity.UseTrackingNumber
+    Public Property UseTrackingNumber() As Boolean Implements IVoucher.UseTrackingNumber
         Get
             Return m_UseTrackingNumber
         End Get
@@ -1154,7 +1154,7 @@ Public Class Voucher
     Dim m_VCHType As String
     <Browsable(True)> _
     <Description("")> _
-    Public Property VCHType() As String Implements IMasterEntity.VCHType
+    Public Property VCHType() As String Implements IVoucher.VCHType
         Get
             Return m_VCHType
         End Get
@@ -1167,7 +1167,7 @@ Public Class Voucher
     Dim m_VoucherDate As Date
     <Browsable(True)> _
     <Description("")> _
-    Public Property VoucherDate() As Date Implements IMasterEntity.VoucherDate
+    Public Property VoucherDate() As Date Implements IVoucher.VoucherDate
         Get
             Return m_VoucherDate
         End Get
@@ -1177,7 +1177,7 @@ Public Class Voucher
         End Set
     End Property
 
-    Public Property VoucherNumber() As String Implements IMasterEntity.VoucherNumber
+    Public Property VoucherNumber() As String Implements IVoucher.VoucherNumber
         Get
             Return strVoucherNumber
         End Get
@@ -1191,7 +1191,7 @@ Public Class Voucher
     'Before changing any code in VoucherTypeName please check the change index: 20051814-0208
     'As this code is related to Function GetLastSavedInvoice()
     Dim m_VoucherTypeName As String
-    Public Property VoucherTypeName() As String Implements IMasterEntity.VoucherTypeName
+    Public Property VoucherTypeName() As String Implements IVoucher.VoucherTypeName
         Get
             Return (m_VoucherTypeName)
         End Get
@@ -1204,7 +1204,7 @@ Public Class Voucher
     Dim m_EnteredBy As String
     <Browsable(True)> _
     <Description("")> _
-    Public Property EnteredBy() As String Implements IMasterEntity.EnteredBy
+    Public Property EnteredBy() As String Implements IVoucher.EnteredBy
         Get
             Return m_EnteredBy
         End Get
@@ -1218,7 +1218,7 @@ Public Class Voucher
     Dim m_ReconcileDate As String
     <Browsable(True)> _
     <Description("")> _
-    Public Property ReconcileDate() As String Implements IMasterEntity.ReconcileDate
+    Public Property ReconcileDate() As String Implements IVoucher.ReconcileDate
         Get
             Return m_ReconcileDate
         End Get
@@ -1231,7 +1231,7 @@ Public Class Voucher
     Dim m_CmpAnnexureNo As String
     <Browsable(True)> _
     <Description("")> _
-    Public Property CmpAnnexureNo() As String Implements IMasterEntity.CmpAnnexureNo
+    Public Property CmpAnnexureNo() As String Implements IVoucher.CmpAnnexureNo
         Get
             Return m_CmpAnnexureNo
         End Get
@@ -1245,7 +1245,7 @@ Public Class Voucher
     Dim m_CmpTypeOfReturn As String
     <Browsable(True)> _
     <Description("")> _
-    Public Property CmpTypeOfReturn() As String Implements IMasterEntity.CmpTypeOfReturn
+    Public Property CmpTypeOfReturn() As String Implements IVoucher.CmpTypeOfReturn
         Get
             Return m_CmpTypeOfReturn
         End Get
@@ -1258,7 +1258,7 @@ Public Class Voucher
     Dim m_CurrencyOne As Integer
     <Browsable(True)> _
     <Description("Indicates the Currency One of the Voucher")> _
-    Public Property CurrencyOne() As Integer Implements IMasterEntity.CurrencyOne
+    Public Property CurrencyOne() As Integer Implements IVoucher.CurrencyOne
         Get
             Return m_CurrencyOne
         End Get
@@ -1271,7 +1271,7 @@ Public Class Voucher
     Dim m_CurrencyTwo As Integer
     <Browsable(True)> _
     <Description("Indicates the Currency Two of the Voucher")> _
-    Public Property CurrencyTwo() As Integer Implements IMasterEntity.CurrencyTwo
+    Public Property CurrencyTwo() As Integer Implements IVoucher.CurrencyTwo
         Get
             Return m_CurrencyTwo
         End Get
@@ -1285,7 +1285,7 @@ Public Class Voucher
     Dim m_CurrencyOneAmount As Decimal
     <Browsable(True)> _
     <Description("Indicates the  Currency One Amount field of Vouchers table in Voucher")> _
-    Public Property CurrencyOneAmount() As Decimal Implements IMasterEntity.CurrencyOneAmount
+    Public Property CurrencyOneAmount() As Decimal Implements IVoucher.CurrencyOneAmount
         Get
             Return m_CurrencyOneAmount
         End Get
@@ -1298,7 +1298,7 @@ Public Class Voucher
     Dim m_CurrencyTwoAmount As Decimal
     <Browsable(True)> _
     <Description("Indicates the Currency Two Amount of the voucher")> _
-    Public Property CurrencyTwoAmount() As Decimal Implements IMasterEntity.CurrencyTwoAmount
+    Public Property CurrencyTwoAmount() As Decimal Implements IVoucher.CurrencyTwoAmount
         Get
             Return m_CurrencyTwoAmount
         End Get
@@ -1312,7 +1312,7 @@ Public Class Voucher
     Dim m_ConversionRatio As Decimal
     <Browsable(True)> _
     <Description("Indicates the Conversion Ration of Vouchers table in Voucher ")> _
-    Public Property ConversionRatio() As Decimal Implements IMasterEntity.ConversionRatio
+    Public Property ConversionRatio() As Decimal Implements IVoucher.ConversionRatio
         Get
             Return m_ConversionRatio
         End Get
@@ -1326,7 +1326,7 @@ Public Class Voucher
     Dim m_IsMemorized As Boolean
     <Browsable(True)> _
     <Description("")> _
-    Public Property IsMemorized() As Boolean Implements IMasterEntity.IsMemorized
+    Public Property IsMemorized() As Boolean Implements IVoucher.IsMemorized
         Get
             Return m_IsMemorized
         End Get
@@ -1339,7 +1339,7 @@ Public Class Voucher
     Dim m_DocumentName As String
     <Browsable(True)> _
     <Description("")> _
-    Public Property DocumentName() As String Implements IMasterEntity.DocumentName
+    Public Property DocumentName() As String Implements IVoucher.DocumentName
         Get
             Return m_DocumentName
         End Get
@@ -1352,7 +1352,7 @@ Public Class Voucher
     Dim m_HowOften As String
     <Browsable(True)> _
     <Description("")> _
-    Public Property HowOften() As String Implements IMasterEntity.HowOften
+    Public Property HowOften() As String Implements IVoucher.HowOften
         Get
             Return m_HowOften
         End Get
@@ -1365,7 +1365,7 @@ Public Class Voucher
     Dim m_RemindMe As Boolean
     <Browsable(True)> _
     <Description("")> _
-    Public Property RemindMe() As Boolean Implements IMasterEntity.RemindMe
+    Public Property RemindMe() As Boolean Implements IVoucher.RemindMe
         Get
             Return m_RemindMe
         End Get
@@ -1378,7 +1378,7 @@ Public Class Voucher
     Dim m_StartDate As Date
     <Browsable(True)> _
     <Description("")> _
-    Public Property StartDate() As Date Implements IMasterEntity.StartDate
+    Public Property StartDate() As Date Implements IVoucher.StartDate
         Get
             Return m_StartDate
         End Get
@@ -1389,7 +1389,7 @@ Public Class Voucher
     End Property
 
     Dim m_ForJobCosting As Boolean
-    Public Property ForJobCosting() As Boolean Implements IMasterEntity.ForJobCosting
+    Public Property ForJobCosting() As Boolean Implements IVoucher.ForJobCosting
         Get
             Return m_ForJobCosting
         End Get
@@ -1400,7 +1400,7 @@ Public Class Voucher
     End Property
 
     Private m_IsAudited As Boolean
-    Public Property IsAudited() As Boolean Implements IMasterEntity.IsAudited
+    Public Property IsAudited() As Boolean Implements IVoucher.IsAudited
         Get
             Return m_IsAudited
         End Get
@@ -1414,7 +1414,7 @@ Public Class Voucher
 
 #Region "IBaseVouchers Properties"
     Private monAmount As Decimal 'amount of the transaction Changed to add Voucher Views renderer 
-    Public Property Amount() As Decimal Implements IBaseTransaction.Amount
+    Public Property Amount() As Decimal Implements IVoucher.Amount
         Get
             Return monAmount
         End Get
@@ -1425,7 +1425,7 @@ Public Class Voucher
     End Property
 
     Private mForex As Decimal
-    Public Property ForexAmount() As Decimal Implements IBaseTransaction.ForexAmount
+    Public Property ForexAmount() As Decimal Implements IVoucher.ForexAmount
         Get
             Return mForex
         End Get
@@ -1436,7 +1436,7 @@ Public Class Voucher
     End Property
 
     Private mHasForex As Boolean
-    Public Property HasForex() As Boolean Implements IBaseTransaction.HasForex
+    Public Property HasForex() As Boolean Implements IVoucher.HasForex
         Get
             Return mHasForex
         End Get
@@ -1446,11 +1446,11 @@ Public Class Voucher
         End Set
     End Property
 
-    Public Property Sequence() As Decimal Implements IBaseTransaction.Sequence
+    Public Property Sequence() As Decimal Implements IVoucher.Sequence
 
     Private mDiffActualQty As Boolean
 
-    Public Property DiffActualQty() As Boolean Implements IBaseTransaction.DiffActualQty
+    Public Property DiffActualQty() As Boolean Implements IVoucher.DiffActualQty
         Get
             Return mDiffActualQty
         End Get
@@ -1463,7 +1463,7 @@ Public Class Voucher
 
 #Region "ILedgerEntry Properties"
     Private mUseForCompound As Boolean
-    Public Property UseForCompound() As Boolean Implements IBaseLedger.UseForCompound
+    Public Property UseForCompound() As Boolean Implements IVoucher.UseForCompound
         Get
             Return mUseForCompound
         End Get
@@ -1474,7 +1474,7 @@ Public Class Voucher
     End Property
 
     Private mFBTFromDate As Date
-    Public Property FBTFromDate() As Date Implements IBaseLedger.FBTFromDate
+    Public Property FBTFromDate() As Date Implements IVoucher.FBTFromDate
         Get
             Return mFBTFromDate
         End Get
@@ -1485,7 +1485,7 @@ Public Class Voucher
     End Property
 
     Private mFBTPaymentType As String
-    Public Property FBTPaymentType() As String Implements IBaseLedger.FBTPaymentType
+    Public Property FBTPaymentType() As String Implements IVoucher.FBTPaymentType
         Get
             Return mFBTPaymentType
         End Get
@@ -1496,7 +1496,7 @@ Public Class Voucher
     End Property
 
     Private mFBTToDate As Date
-    Public Property FBTToDate() As Date Implements IBaseLedger.FBTToDate
+    Public Property FBTToDate() As Date Implements IVoucher.FBTToDate
         Get
             Return mFBTToDate
         End Get
@@ -1507,7 +1507,7 @@ Public Class Voucher
     End Property
 
     Private mFBTLedgerID As Integer
-    Public Property FBTLedgerID() As Integer Implements IBaseLedger.FBTLedgerID
+    Public Property FBTLedgerID() As Integer Implements IVoucher.FBTLedgerID
         Get
             Return mFBTLedgerID
         End Get
@@ -1577,7 +1577,7 @@ Public Class Voucher
     End Property
 
     Public Property PriceListID() As Integer
-    Public Property VoucherClassID() As Integer Implements ISecondaryMasterEntity.VoucherClassID
+    Public Property VoucherClassID() As Integer Implements IVoucher.VoucherClassID
     Public Property PartyLedgerID() As Integer
     Public Property VoucherTypeID() As Integer Implements IVoucher.VoucherTypeID
 
@@ -1733,11 +1733,11 @@ Public Class Voucher
 
 #Region "Methods"
 
-    Public Function GetXML() As String
+    Public Function GetXML() As String Implements IVoucher.GetXML
         Return Nothing
     End Function
 
-    Public Overridable Function LoadXML(ByVal nav As System.Xml.XPath.XPathNavigator, ByVal nsmgr As System.Xml.XmlNamespaceManager) As Boolean
+    Public Overridable Function LoadXML(ByVal nav As System.Xml.XPath.XPathNavigator, ByVal nsmgr As System.Xml.XmlNamespaceManager) As Boolean Implements IVoucher.LoadXML
         Return False
     End Function
 
@@ -1746,22 +1746,22 @@ Public Class Voucher
     End Function
 
     'Save the Data, Basically Make Modifications in the Database
-    Public Overridable Sub Save()
+    Public Overridable Sub Save() Implements IVoucher.Save
 
     End Sub
 
     <Description("")> _
-Public Overridable Sub Delete()
+Public Overridable Sub Delete() Implements IVoucher.Delete
 
     End Sub
 
 #Region "Begin Update and End Update"
 
-    Public Sub BeginUpdate()
+    Public Sub BeginUpdate() Implements IVoucher.BeginUpdate
 
     End Sub
 
-    Public Sub EndUpdate()
+    Public Sub EndUpdate() Implements IVoucher.EndUpdate
 
     End Sub
 #End Region
@@ -2013,7 +2013,7 @@ Public Overridable Sub Delete()
 
     End Sub
 
-    Public Overridable Function IsValid() As Boolean
+    Public Overridable Function IsValid() As Boolean Implements IVoucher.IsValid
     End Function
 
     ''' <summary>

@@ -6,4 +6,5 @@ Public Interface IAdditionalDetails
     ''' </summary>
     ReadOnly Property TotalAmount() As Decimal
 
+    Function IsValid() As Boolean
 End Interface

@@ -11,4 +11,5 @@ Public Interface ICategoryAllocation
 #End Region
 
 
+    Property CategoryID As Integer
 End Interface

@@ -16,6 +16,28 @@ Public Interface IExportDetails
 
 #End Region
 
+    Property ExMfg_ARE1No() As String
+    Property ExMfg_ARE1Date() As Date
+    Property ExMfg_ARE2No() As String
+    Property ExMfg_ARE2Date() As Date
+    Property ExMfg_ARE3No() As String
+    Property ExMfg_ARE3Date() As Date
+    Property ExMfg_ARE2CNo() As String
+    Property ExMfg_ARE2CDate() As Date
+    Property ExMfg_NotificationNo() As String
+    Property ExMfg_NotificationDate() As Date
+    Property ExMfg_RebateDisclaimerParty() As String
+    Property ExMfg_BLAWBNo() As String
+    Property ExMfg_BLAWBDate() As Date
+    Property ExMfg_ShipVesselDate() As Date
+    Property ExMfg_BankName() As String
+    Property ExMfg_ProofOfExportDate() As Date
+    Property ExMfg_ShipmentDate() As Date
+    Property ExMfg_CT3Date() As Date
+    Property ExMfg_CT3No() As String
+    Property ExMfg_InsurancePolicyNo() As String
+    Property ExMfg_PartyBondDate() As Date
+    Property ExMfg_PartyBondNo() As String
 End Interface
 
 ''' <summary>

@@ -16,6 +16,8 @@ Public Interface IGenericCollection(Of T)
     Overloads Sub Add(ByVal item As T)
     Overloads Sub Insert(ByVal index As Integer, ByVal item As T)
     Overloads Sub Remove(ByVal item As T)
+    Property ParentVoucher() As IVoucher
+    Property Parent() As Object
 
 #End Region
 

@@ -47,11 +47,15 @@ Public Interface IInvoiceVoucher
     ''' </summary>
     Property DateTimeofInvoice() As String
     Property DateTimeofRemoval() As String
-    Property MotorVehicleNo() As String
 
 #End Region
 
 #End Region
 
 
+    Property PlaceOfReceipt() As String
+    Property PortOfDischarge() As String
+    Property PortOfLoading() As String
+    Property ShipVesselNo() As String
+    Property DestinationCountry() As String
 End Interface

@@ -48,6 +48,7 @@ Public Interface IManufacturingOrderDetails
     Property Status() As eStatus
 
 
+    Function IsValid() As Boolean
 End Interface
 #End Region
 
@@ -64,6 +65,7 @@ Public Interface IManufacturingOrderAttachmentDetail
     Property ParentID() As String
     Property IsDisplayImage() As Boolean
     Property FilePath() As String
+    Function IsValid() As Boolean
 End Interface
 
 #End Region

@@ -5,4 +5,5 @@ Public Interface ISerialNumber
 #Region "Properties"
     Property Name() As String
 #End Region
+    Function IsValid() As Boolean
 End Interface

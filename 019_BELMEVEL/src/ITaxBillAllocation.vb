@@ -30,4 +30,6 @@ Public Interface ITaxBillAllocation
     Property ServiceTaxPartyAccount() As ILedger
 #End Region
 
+    Property IncomeTax() As Decimal
+    Property StPartyLedgerID() As Integer
 End Interface

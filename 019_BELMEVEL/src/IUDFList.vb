@@ -11,4 +11,5 @@ Public Interface IUDFList
     Property TagName() As String
 
 #End Region
+    Function GetXML() As String
 End Interface

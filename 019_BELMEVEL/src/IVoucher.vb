@@ -7,6 +7,7 @@ Imports S = BELMEVEL.AppSettings
 ''' Save, Delete and IsValid.
 ''' </summary>
 Public Interface IVoucher
+    Inherits System.ComponentModel.INotifyPropertyChanged, ICSTDetails
 
     Property [ChequeNumber]() As String
     Property [RemoteID]() As String
@@ -95,4 +96,58 @@ Public Interface IVoucher
     Sub BeginUpdate()
     Sub EndUpdate()
     ReadOnly Property HtMastersNotExist() As Dictionary(Of String, String)
+    Property IsSingleEntryMode() As Boolean
+    Property IsAutoEntry() As Boolean
+    Property VoucherTypeID() As Integer
+    Property DestinationGodownID() As Integer
+    Property CostCentreClassID() As Integer
+    Property ProcessStatus() As eProcessStatus
+    Property Status() As eStatus
+    Property SequenceID() As Integer
+    Property ManufacturingOrderNo() As String
+    Property LIST_MANUFACTURINGORDERDETAILS() As IManufacturingOrderDetails
+    ReadOnly Property LIST_MANUFACTURINGORDERATTACHMENTDETAILS() As IManufacturingOrderAttachmentDetails
+    Property CommissionBookedAmount() As Decimal
+    Property CommissionBookedForexAmount() As Decimal
+    Property PreviousVoucherDate() As Date
+    Property POSCustomer() As String
+    ReadOnly Property UseForExciseTraderInvoice() As Boolean
+    ReadOnly Property UseForExciseManufacturing() As Boolean
+    ReadOnly Property UseForProcessJournal() As Boolean
+    Property TDSActChallDate() As Date
+    Property TDSChlnType() As String
+    Property ApplicableUpto() As Date
+    Property SetOffClaimable() As eSetOffClaimable
+    Property ShippedBy() As String
+    Property MotorVehicleNo() As String
+    Property ClassName() As String
+    Property Destination() As String
+    Property PartyLedgerName() As String
+    Property PartyName() As String
+    Property PriceLevel() As String
+    Property Reference() As String
+    Property VCHTDSBankName() As String
+    Property Buyer() As String
+    Property DateTimeofRemoval() As String
+    Property DateTimeofInvoice() As String
+    Property BuyerAddress() As String
+    Property BasePartyName() As String
+    Property STNo() As String
+    Property FinalDestination() As String
+    Property OrderRef() As String
+    Property DueDateOfPymt() As String
+    Property ShipDocumentNo() As String
+    ReadOnly Property LIST_ADDRESS() As IAddresses
+    ReadOnly Property LIST_BUYERADDRESS() As IBuyerAddresses
+    ReadOnly Property LIST_INVOICEDELNOTES() As IInvoiceDelNotes
+    ReadOnly Property LIST_INVOICEORDERLIST() As IInvoiceOrderLists
+    ReadOnly Property LIST_INVOICEQUOTATIONLIST() As IInvoiceQuotationLists
+    ReadOnly Property LISTS_UDF() As IUDFLists
+    ReadOnly Property LIST_ORDERTERMS() As IOrderTerms
+    Property VoucherChequeName() As String
+    Property VoucherCrossComment() As String
+    Property IsPaymentPeriod() As Boolean
+    Property Sequence() As Decimal
+    Property VoucherClassID() As Integer
+    Property IsCSTDelcaredGoodsSales() As Boolean
 End Interface
