@@ -133,11 +133,7 @@ Public Class AccountingAllocation
             Return Nothing
         End Get
     End Property
-    ''' <summary>
-    ''' This is not part of IAccountingAllocation, so callers holding only the interface cannot see
-    ''' TDS deductions.
-    ''' </summary>
-    Public ReadOnly Property List_TDSDeductions() As ITDSDeductions
+    Public ReadOnly Property List_TDSDeductions() As ITDSDeductions Implements IAccountingAllocation.List_TDSDeductions
         Get
             Return Nothing
         End Get
@@ -163,7 +159,7 @@ Public Class AccountingAllocation
         Set(ByVal value As eTaxClassification)
         End Set
     End Property
-    Public Property TDSPartyName() As String
+    Public Property TDSPartyName() As String Implements IAccountingAllocation.TDSPartyName
         Get
             Return Nothing
         End Get
@@ -221,84 +217,84 @@ Public Class AccountingAllocation
         Set(ByVal value As Integer)
         End Set
     End Property
-    Public Property CustomerAccount() As ILedger
+    Public Property CustomerAccount() As ILedger Implements IAccountingAllocation.CustomerAccount
         Get
             Return Nothing
         End Get
         Set(ByVal value As ILedger)
         End Set
     End Property
-    Public Property CreditCardNo() As String
+    Public Property CreditCardNo() As String Implements IAccountingAllocation.CreditCardNo
         Get
             Return Nothing
         End Get
         Set(ByVal value As String)
         End Set
     End Property
-    Public Property BankName() As String
+    Public Property BankName() As String Implements IAccountingAllocation.BankName
         Get
             Return Nothing
         End Get
         Set(ByVal value As String)
         End Set
     End Property
-    Public Property ChequeNo() As String
+    Public Property ChequeNo() As String Implements IAccountingAllocation.ChequeNo
         Get
             Return Nothing
         End Get
         Set(ByVal value As String)
         End Set
     End Property
-    Public Property CashTendered() As Decimal
+    Public Property CashTendered() As Decimal Implements IAccountingAllocation.CashTendered
         Get
             Return Nothing
         End Get
         Set(ByVal value As Decimal)
         End Set
     End Property
-    Public Property Balance() As Decimal
+    Public Property Balance() As Decimal Implements IAccountingAllocation.Balance
         Get
             Return Nothing
         End Get
         Set(ByVal value As Decimal)
         End Set
     End Property
-    Public Property PaymentMode() As ePaymentMode
+    Public Property PaymentMode() As ePaymentMode Implements IAccountingAllocation.PaymentMode
         Get
             Return Nothing
         End Get
         Set(ByVal value As ePaymentMode)
         End Set
     End Property
-    Public Property RemoveZeroEntries() As Boolean
+    Public Property RemoveZeroEntries() As Boolean Implements IAccountingAllocation.RemoveZeroEntries
         Get
             Return False
         End Get
         Set(ByVal value As Boolean)
         End Set
     End Property
-    Public Property STCRADJPercent() As Decimal
+    Public Property STCRADJPercent() As Decimal Implements IAccountingAllocation.STCRADJPercent
         Get
             Return Nothing
         End Get
         Set(ByVal value As Decimal)
         End Set
     End Property
-    Public Property IsDrBackgroundEntry() As Boolean
+    Public Property IsDrBackgroundEntry() As Boolean Implements IAccountingAllocation.IsDrBackgroundEntry
         Get
             Return False
         End Get
         Set(ByVal value As Boolean)
         End Set
     End Property
-    Public Property LedgerFromItem() As Boolean
+    Public Property LedgerFromItem() As Boolean Implements IAccountingAllocation.LedgerFromItem
         Get
             Return False
         End Get
         Set(ByVal value As Boolean)
         End Set
     End Property
-    Public Property SerialNumInPla() As String
+    Public Property SerialNumInPla() As String Implements IAccountingAllocation.SerialNumInPla
         Get
             Return Nothing
         End Get

@@ -14,6 +14,17 @@ Public Class BatchAllocations
 
     End Function
 
+    ''' <summary>
+    ''' The total quantity of the batch lines.
+    ''' </summary>
+    Public Function GetQuantity() As Decimal Implements IBatchAllocations.GetQuantity
+        Dim total As Decimal = 0
+        For Each batch As IBatchAllocation In Me
+            total += batch.Quantity
+        Next
+        Return total
+    End Function
+
     Friend Sub Save(ByVal InventoryID As Int32, ByVal StockItemID As Int32, ByVal Rate As Decimal)
 
     End Sub

@@ -393,7 +393,7 @@ Public Class BillAllocation : Inherits BaseChildEntity : Implements IBillAllocat
 
 
     'To identify bill allocation is coming from Commission payment 
-    Public Property IsCommissionPayment As Boolean
+    Public Property IsCommissionPayment As Boolean Implements IBillAllocation.IsCommissionPayment
         Get
             Return mIsCommissionPayment
         End Get

@@ -59,6 +59,15 @@ Public Class GenericCollection(Of T)
         End Set
     End Property
 
+    ''' <summary>
+    ''' The items of the collection, in order.
+    ''' </summary>
+    Public ReadOnly Property Records() As IList(Of T) Implements IGenericCollection(Of T).Records
+        Get
+            Return Me.Items
+        End Get
+    End Property
+
     Private _Parent As Object
     Public Property Parent() As Object Implements IGenericCollection(Of T).Parent
         Get

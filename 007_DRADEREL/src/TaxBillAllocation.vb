@@ -69,7 +69,7 @@ Imports System.Globalization
     ''' </summary>
     ''' <value>TDSLedger is a string contains the name of the TDSLedger Account</value>
     ''' <returns>String</returns>
-    Public Property TDSLedger() As String
+    Public Property TDSLedger() As String Implements ITaxBillAllocation.TDSLedger
         Get
             Return mTDSLedger
         End Get

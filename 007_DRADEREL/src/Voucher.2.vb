@@ -83,7 +83,7 @@ Public Class Voucher
     'Date of Business Change:- 2005-01-11
     'Description of Business Change:- Copy voucher feature needs to be supported.
     '                                 A different collection is needed to store details of the voucher source
-    Public Voucher_SourceView As Views.IVoucherView
+    Public Voucher_SourceView As IVoucherView
     Public Voucher_SourceID As Integer
 
     Protected ID As Integer

@@ -50,4 +50,6 @@ Public Interface IBatchAllocation
     Property AddlExpenseAmount() As Decimal
     Property AddlExpenseForexAmount() As Decimal
 
+    Property Quantity() As Decimal
+    Property SerialNos() As List(Of ISerialNumber)
 End Interface

@@ -21,4 +21,8 @@ Public Interface IGenericCollection(Of T)
 
 #End Region
 
+    ''' <summary>
+    ''' The items of the collection, in order.
+    ''' </summary>
+    ReadOnly Property Records() As IList(Of T)
 End Interface

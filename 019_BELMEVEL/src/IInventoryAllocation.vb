@@ -67,4 +67,11 @@ Public Interface IInventoryAllocation
 
 #End Region
 
+    ReadOnly Property BatchAllocations() As IBatchAllocations
+    Sub ToStockItem()
+    Property StockDetailID() As Integer
+    Property Quantity() As Decimal
+    Property KeepNoStock() As Boolean
+    Property MeasurementUnit() As IMeasurementUnit
+    Property SerialNos() As List(Of ISerialNumber)
 End Interface

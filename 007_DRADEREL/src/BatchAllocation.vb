@@ -1,0 +1,46 @@
+Imports BELMEVEL
+
+''' <summary>
+''' One batch line under an inventory allocation: godown, batch, quantities, rate and amount,
+''' with its serial numbers, attributes and additional details.
+''' </summary>
+<Serializable()> Public Class BatchAllocation
+    Inherits BaseChildEntity
+    Implements IBatchAllocation
+
+    Public Property AdditionalAmount As Decimal Implements IBatchAllocation.AdditionalAmount
+    Public Property Amount As Decimal Implements IBatchAllocation.Amount
+    Public Property BatchName As String Implements IBatchAllocation.BatchName
+    Public Property Discount As Decimal Implements IBatchAllocation.Discount
+    Public Property ExpiryPeriod As String Implements IBatchAllocation.ExpiryPeriod
+    Public Property GodownName As String Implements IBatchAllocation.GodownName
+    Public Property MfdOn As Date Implements IBatchAllocation.MfdOn
+    Public Property OrderDueDate As Date Implements IBatchAllocation.OrderDueDate
+    Public Property OrderNo As String Implements IBatchAllocation.OrderNo
+    Public Property Per As String Implements IBatchAllocation.Per
+    Public Property Rate As Decimal Implements IBatchAllocation.Rate
+    Public Property TrackingNumber As String Implements IBatchAllocation.TrackingNumber
+    Public Property ActualQuantity As Decimal Implements IBatchAllocation.ActualQuantity
+    Public Property BilledQuantity As Decimal Implements IBatchAllocation.BilledQuantity
+    Public Property GodownAccount As IGodown Implements IBatchAllocation.GodownAccount
+    Public Property ExciseAmount As Decimal Implements IBatchAllocation.ExciseAmount
+    Public Property QuotationNo As String Implements IBatchAllocation.QuotationNo
+    Public Property QuotationDueDate As Date Implements IBatchAllocation.QuotationDueDate
+    Public Property ActualQuantity2 As Decimal Implements IBatchAllocation.ActualQuantity2
+    Public Property ActualQuantity3 As Decimal Implements IBatchAllocation.ActualQuantity3
+    Public Property SequenceID As Integer Implements IBatchAllocation.SequenceID
+    Public Property IsHidden As Boolean Implements IBatchAllocation.IsHidden
+    Public Property AddlExpenseAmount As Decimal Implements IBatchAllocation.AddlExpenseAmount
+    Public Property AddlExpenseForexAmount As Decimal Implements IBatchAllocation.AddlExpenseForexAmount
+    Public Property Quantity As Decimal Implements IBatchAllocation.Quantity
+    Public Property SerialNos As List(Of ISerialNumber) Implements IBatchAllocation.SerialNos
+    Public ReadOnly Property List_AdditionalDetails As IAdditionalDetails = New AdditionalDetails() Implements IBatchAllocation.List_AdditionalDetails
+    Public ReadOnly Property List_CategoryAllocations As ICategoryAllocations = New CategoryAllocations() Implements IBatchAllocation.List_CategoryAllocations
+    Public ReadOnly Property List_SerialNo As ISerialNumbers = New SerialNumbers() Implements IBatchAllocation.List_SerialNo
+    Public ReadOnly Property List_InventoryAllocations As IInventoryAllocations = New InventoryAllocations() Implements IBatchAllocation.List_InventoryAllocations
+    Public ReadOnly Property List_AttributeDetails As IAttributeDetails = New AttributeDetails() Implements IBatchAllocation.List_AttributeDetails
+    Public ReadOnly Property List_ExciseMfgWastages As IExciseMfgWastages Implements IBatchAllocation.List_ExciseMfgWastages
+
+    Public ReadOnly Property NetRate As Decimal Implements IBatchAllocation.NetRate
+
+End Class

@@ -1,0 +1,73 @@
+Imports BELMEVEL
+
+''' <summary>
+''' One stock item line of a voucher: item, quantities, rate and amount, with its batch, category,
+''' accounting, excise and additional-detail allocations.
+''' </summary>
+<Serializable()> Public Class InventoryAllocation
+    Inherits BaseChildEntity
+    Implements IInventoryAllocation
+
+    Public Property ActualAmount As Decimal Implements IInventoryAllocation.ActualAmount
+    Public Property ActualRate As String Implements IInventoryAllocation.ActualRate
+    Public Property AdditionalAmount As Decimal Implements IInventoryAllocation.AdditionalAmount
+    Public Property Amount As Decimal Implements IInventoryAllocation.Amount
+    Public Property Discount As Decimal Implements IInventoryAllocation.Discount
+    Public Property IsDeemedPositive As Boolean Implements IInventoryAllocation.IsDeemedPositive
+    Public Property MRPRate As Decimal Implements IInventoryAllocation.MRPRate
+    Public Property Rate As Decimal Implements IInventoryAllocation.Rate
+    Public Property StockItemName As String Implements IInventoryAllocation.StockItemName
+    Public Property TagName As String Implements IInventoryAllocation.TagName
+    Public Property NumPackages As String Implements IInventoryAllocation.NumPackages
+    Public Property PackageMarks As String Implements IInventoryAllocation.PackageMarks
+    Public Property Per As String Implements IInventoryAllocation.Per
+    Public Property PerID As Integer Implements IInventoryAllocation.PerID
+    Public Property RateInBase As String Implements IInventoryAllocation.RateInBase
+    Public Property ActualQtyInBase As String Implements IInventoryAllocation.ActualQtyInBase
+    Public Property BilledQtyInBase As String Implements IInventoryAllocation.BilledQtyInBase
+    Public Property RateOfDuty As Decimal Implements IInventoryAllocation.RateOfDuty
+    Public Property StockItemID As Integer Implements IInventoryAllocation.StockItemID
+    Public Property ActualQuantity As Decimal Implements IInventoryAllocation.ActualQuantity
+    Public Property BilledQuantity As Decimal Implements IInventoryAllocation.BilledQuantity
+    Public Property ItemAccount As IStockItem Implements IInventoryAllocation.ItemAccount
+    Public Property UnitAccount As IUnitOfMeasure Implements IInventoryAllocation.UnitAccount
+    Public Property RoutingName As String Implements IInventoryAllocation.RoutingName
+    Public Property RoutingID As Integer Implements IInventoryAllocation.RoutingID
+    Public ReadOnly Property NetRate As Decimal Implements IInventoryAllocation.NetRate
+    Public Property IsHidden As Boolean Implements IInventoryAllocation.IsHidden
+    Public Property TraderPLARGSlNo As Integer Implements IInventoryAllocation.TraderPLARGSlNo
+    Public Property AddlExpenseAmount As Decimal Implements IInventoryAllocation.AddlExpenseAmount
+    Public Property AddlExpenseForexAmount As Decimal Implements IInventoryAllocation.AddlExpenseForexAmount
+    Public Property StockDetailID As Integer Implements IInventoryAllocation.StockDetailID
+    Public Property Quantity As Decimal Implements IInventoryAllocation.Quantity
+    Public Property KeepNoStock As Boolean Implements IInventoryAllocation.KeepNoStock
+    Public Property MeasurementUnit As IMeasurementUnit Implements IInventoryAllocation.MeasurementUnit
+    Public Property SerialNos As List(Of ISerialNumber) Implements IInventoryAllocation.SerialNos
+
+    Public ReadOnly Property LISTS_UDF As IUDFLists = New UDFLists() Implements IInventoryAllocation.LISTS_UDF
+    Public ReadOnly Property List_AccountingAllocations As IAccountingAllocations = New AccountingAllocations() Implements IInventoryAllocation.List_AccountingAllocations
+    Public ReadOnly Property List_AdditionalDetails As IAdditionalDetails = New AdditionalDetails() Implements IInventoryAllocation.List_AdditionalDetails
+    Public ReadOnly Property List_BatchAllocations As IBatchAllocations = New BatchAllocations() Implements IInventoryAllocation.List_BatchAllocations
+    Public ReadOnly Property List_CategoryAllocations As ICategoryAllocations = New CategoryAllocations() Implements IInventoryAllocation.List_CategoryAllocations
+    Public ReadOnly Property List_USERDESCRIPTION As IUserDescriptions = New UserDescriptions() Implements IInventoryAllocation.List_USERDESCRIPTION
+    Public ReadOnly Property List_ExciseAllocations As IExciseAllocations = New ExciseAllocations() Implements IInventoryAllocation.List_ExciseAllocations
+
+    ''' <summary>
+    ''' The batch lines of this item line (the same list as List_BatchAllocations).
+    ''' </summary>
+    Public ReadOnly Property BatchAllocations As IBatchAllocations Implements IInventoryAllocation.BatchAllocations
+        Get
+            Return List_BatchAllocations
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Takes the stock item's name and ID from ItemAccount, when one is set.
+    ''' </summary>
+    Public Sub ToStockItem() Implements IInventoryAllocation.ToStockItem
+        If ItemAccount Is Nothing Then Return
+        StockItemName = ItemAccount.Name
+        StockItemID = ItemAccount.ID
+    End Sub
+
+End Class
