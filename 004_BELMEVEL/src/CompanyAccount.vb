@@ -530,6 +530,43 @@ Partial Public Class CompanyAccount
         m_IsConnectionEstablished = True
     End Sub
 
+    ''' <summary>
+    ''' The active company of the session (Singleton.BELMEVELInstance), as the voucher entities
+    ''' (007) reach it.
+    ''' </summary>
+    Public Shared ReadOnly Property CurrentCompany() As CompanyAccount
+        Get
+            Return CType(Singleton.BELMEVELInstance.Company, CompanyAccount)
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The SqlClient connection string of this company's database (the SQL Server connection
+    ''' string without a provider).
+    ''' </summary>
+    Public ReadOnly Property BELMEVELConnectionString() As String
+        Get
+            Return Me.sqlADODBConnectionString
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The namespace of the generated entity classes under DRADEREL (DRADEREL.Std.CustomerEntity).
+    ''' </summary>
+    Public ReadOnly Property BusinessLayerName() As String
+        Get
+            Return "Std"
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' An adapter that fills a view's table (view.TableName) from
+    ''' this company's database.
+    ''' </summary>
+    Public Function GetAdapter(ByVal view As Object) As IDataAdapter
+        Return New System.Data.SqlClient.SqlDataAdapter("SELECT * FROM [" & view.TableName & "]", Me.BELMEVELConnectionString)
+    End Function
+
     Public Sub New(ByVal parent As ICompanyAccountView)
         ' Each company gets its own CRA4 instance. The parent argument is not stored.
         window4 = New CRA4()

@@ -214,4 +214,126 @@
 
     End Function
 
+#Region " Entity helpers "
+
+    ''' <summary>
+    ''' Set when a property changes after loading; LoadXML clears it again.
+    ''' </summary>
+    Protected mDirtyFlag As Boolean
+
+    ''' <summary>
+    ''' The reason the last IsValid, GetXML or LoadXML call refused the entity.
+    ''' </summary>
+    Public Property ValidationErrorEventText() As String
+
+    Protected Sub MarkDirty()
+        mDirtyFlag = True
+    End Sub
+
+    ''' <summary>
+    ''' Records that the property kept in the named field was set.
+    ''' </summary>
+    Protected Sub SetLoadedProperty(ByVal fieldName As String)
+        mDirtyFlag = True
+    End Sub
+
+    ''' <summary>
+    ''' One child element: &lt;tag&gt;value&lt;/tag&gt;. Numbers are written with the invariant
+    ''' culture, with the given number of decimals when decimals is not negative.
+    ''' </summary>
+    Protected Function FormatXMLValue(ByVal tag As String, ByVal value As Object, Optional ByVal decimals As Integer = -1) As String
+        Dim text As String
+        If TypeOf value Is Decimal OrElse TypeOf value Is Double OrElse TypeOf value Is Single Then
+            If decimals >= 0 Then
+                text = CDec(value).ToString("F" & decimals, Globalization.CultureInfo.InvariantCulture)
+            Else
+                text = CDec(value).ToString(Globalization.CultureInfo.InvariantCulture)
+            End If
+        Else
+            text = Convert.ToString(value, Globalization.CultureInfo.InvariantCulture)
+        End If
+        Return "<" & tag & ">" & Encode(text) & "</" & tag & ">"
+    End Function
+
+    ''' <summary>
+    ''' Escapes the XML special characters of a value.
+    ''' </summary>
+    Protected Function Encode(ByVal value As String) As String
+        If value Is Nothing Then Return String.Empty
+        Return System.Security.SecurityElement.Escape(value)
+    End Function
+
+    ''' <summary>
+    ''' Puts a value between double quotes, as an attribute value.
+    ''' </summary>
+    Protected Function Quote(ByVal value As String) As String
+        Return Chr(34) & value & Chr(34)
+    End Function
+
+    ''' <summary>
+    ''' The attribute's text, or defaultValue when it is missing. With a date, number or Boolean
+    ''' default the text is read as that kind of value (invariant culture).
+    ''' </summary>
+    Protected Function GetAttribute(ByVal nav As System.Xml.XPath.XPathNavigator, ByVal name As String, Optional ByVal defaultValue As Object = Nothing) As Object
+        Dim text As String = nav.GetAttribute(name, String.Empty)
+        If String.IsNullOrEmpty(text) Then Return defaultValue
+        Return ReadAs(text, defaultValue)
+    End Function
+
+    ''' <summary>
+    ''' The text of the child element tag, or defaultValue when there is none.
+    ''' </summary>
+    Protected Function GetXMLTag(ByVal nav As System.Xml.XPath.XPathNavigator, ByVal tag As String, ByVal defaultValue As Object, ByVal nsmgr As System.Xml.XmlNamespaceManager) As Object
+        Dim node As System.Xml.XPath.XPathNavigator = nav.SelectSingleNode(tag, nsmgr)
+        If node Is Nothing Then Return defaultValue
+        Return ReadAs(node.Value, defaultValue)
+    End Function
+
+    Private Shared Function ReadAs(ByVal text As String, ByVal sample As Object) As Object
+        Dim inv As Globalization.CultureInfo = Globalization.CultureInfo.InvariantCulture
+        If TypeOf sample Is Date Then Return Date.Parse(text, inv)
+        If TypeOf sample Is Boolean Then Return Boolean.Parse(text)
+        If TypeOf sample Is Integer OrElse TypeOf sample Is Decimal OrElse TypeOf sample Is Double Then Return Decimal.Parse(text, Globalization.NumberStyles.Any, inv)
+        Return text
+    End Function
+
+    ''' <summary>
+    ''' "column = value" for an UPDATE's SET list, the value written as a SQL literal.
+    ''' </summary>
+    Protected Function sqlEncode(ByVal column As String, ByVal value As Object) As String
+        Return column & " = " & SqlLiteral(value)
+    End Function
+
+    ''' <summary>
+    ''' The value of the named column of this entity's row, as a SQL literal.
+    ''' </summary>
+    Protected Function sqlValue(ByVal column As String) As String
+        Return SqlLiteral(dr(column))
+    End Function
+
+    ''' <summary>
+    ''' A value as a SQL literal: NULL, a number, or a quoted string or date with its quotes
+    ''' doubled.
+    ''' </summary>
+    Friend Shared Function SqlLiteral(ByVal value As Object) As String
+        Dim inv As Globalization.CultureInfo = Globalization.CultureInfo.InvariantCulture
+        If value Is Nothing OrElse IsDBNull(value) Then Return "NULL"
+        If TypeOf value Is Boolean Then Return If(CBool(value), "1", "0")
+        If TypeOf value Is Date Then Return "'" & CDate(value).ToString("yyyy-MM-dd HH:mm:ss", inv) & "'"
+        If TypeOf value Is Byte() Then Return "0x" & BitConverter.ToString(CType(value, Byte())).Replace("-", "")
+        If TypeOf value Is [Enum] Then Return Convert.ToInt32(value).ToString(inv)
+        If TypeOf value Is String OrElse TypeOf value Is Char Then Return "'" & CStr(value).Replace("'", "''") & "'"
+        Return Convert.ToString(value, inv)
+    End Function
+
+    ''' <summary>
+    ''' Runs a statement against the company database; True when it ran.
+    ''' </summary>
+    Protected Function ExecQuery(ByVal sql As String, Optional ByVal parentID As Integer = 0) As Boolean
+        TPLUSPLUS.DB.ExecuteNonQuery(sql)
+        Return True
+    End Function
+
+#End Region
+
 End Class

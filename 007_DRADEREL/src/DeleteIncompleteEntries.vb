@@ -55,7 +55,7 @@ Public Class DeleteIncompleteEntries
 
             sqlQueryView = "select e.tac_itemTrnLine_Header5Value from tac_itemTrnLine e where not EXISTS (SELECT * FROM tacifc_XXItemTrnLineAllocations a where e.TAC_ITEMTRNLINE_PRIMARYKEY= a.tacifc_XXitemTrnLineAllocations_Header7Value and a.tacifc_XXitemTrnLineAllocations_IsDelete =0) and tac_itemTrnLine_IsDelete=0"
 
-            Dim da As New SqlClient.SqlDataAdapter(sqlQueryView, DRADEREL.CompanyAccount.CurrentCompany.BELMEVELConnectionString)
+            Dim da As New SqlClient.SqlDataAdapter(sqlQueryView, CompanyAccount.CurrentCompany.BELMEVELConnectionString)
             Dim dt As New DataTable
             da.Fill(dt)
             ' ToTable(True) drops repeats, since a voucher with several unallocated lines

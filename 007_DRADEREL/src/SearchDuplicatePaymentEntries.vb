@@ -18,7 +18,7 @@ Public Class SearchDuplicatePaymentEntries
         sbQuery.Append("and a.tac_financialTrn_isDelete=0 and b.tac_financialTrn_isDelete=0 ")
         sbQuery.Append("and a.TAC_FINANCIALTRN_OWNERCLASSID='IBPay' and b.TAC_FINANCIALTRN_OWNERCLASSID='IBPay' and a.TAC_FINANCIALTRN_TRANDATE=b.TAC_FINANCIALTRN_TRANDATE")
 
-        Dim da As New SqlClient.SqlDataAdapter(sbQuery.ToString, DRADEREL.CompanyAccount.CurrentCompany.BELMEVELConnectionString)
+        Dim da As New SqlClient.SqlDataAdapter(sbQuery.ToString, CompanyAccount.CurrentCompany.BELMEVELConnectionString)
         Dim dt As New DataTable
         da.Fill(dt)
         Return dt

@@ -1,0 +1,64 @@
+Imports System.Data.SqlClient
+Imports BELMEVEL
+
+Namespace Global.TPLUSPLUS
+
+    ''' <summary>
+    ''' Runs SQL text against the open company's database (SqlClient, connection string from
+    ''' CompanyAccount.CurrentCompany.BELMEVELConnectionString). The voucher entities save and
+    ''' read their rows through it.
+    ''' </summary>
+    Public Module DB
+
+        ''' <summary>
+        ''' The connection string used; set by the caller, else the current company's.
+        ''' </summary>
+        Public Property ConnectionString() As String
+            Get
+                If mConnectionString IsNot Nothing Then Return mConnectionString
+                Return CompanyAccount.CurrentCompany.BELMEVELConnectionString
+            End Get
+            Set(ByVal value As String)
+                mConnectionString = value
+            End Set
+        End Property
+        Private mConnectionString As String
+
+        Public Function ExecuteNonQuery(ByVal sql As String) As Integer
+            If String.IsNullOrEmpty(sql) Then Return 0
+            Using cn As New SqlConnection(ConnectionString), cmd As New SqlCommand(sql, cn)
+                cn.Open()
+                Return cmd.ExecuteNonQuery()
+            End Using
+        End Function
+
+        Public Function ExecuteScalar(ByVal sql As String) As Object
+            Using cn As New SqlConnection(ConnectionString), cmd As New SqlCommand(sql, cn)
+                cn.Open()
+                Return cmd.ExecuteScalar()
+            End Using
+        End Function
+
+        ''' <summary>
+        ''' A reader over the result; closing it closes its connection.
+        ''' </summary>
+        Public Function Fill(ByVal sql As String) As IDataReader
+            Dim cn As New SqlConnection(ConnectionString)
+            cn.Open()
+            Return New SqlCommand(sql, cn).ExecuteReader(CommandBehavior.CloseConnection)
+        End Function
+
+        ''' <summary>
+        ''' The whole result of a batch, one table per result set.
+        ''' </summary>
+        Public Function FillDataSet(ByVal sql As String) As DataSet
+            Dim ds As New DataSet
+            Using da As New SqlDataAdapter(sql, ConnectionString)
+                da.Fill(ds)
+            End Using
+            Return ds
+        End Function
+
+    End Module
+
+End Namespace
