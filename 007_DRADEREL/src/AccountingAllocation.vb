@@ -525,4 +525,14 @@ Public Class AccountingAllocation
         End Set
     End Property
 
+    ''' <summary>
+    ''' Whether the amount was worked out by the normal (percentage) calculation.
+    ''' </summary>
+    Public Property IsNormalCalculationSet As Boolean
+    ''' <summary>
+    ''' The stock item and serial numbers a line with serialised items carries.
+    ''' </summary>
+    Public Property StockItemName As String Implements IAccountingAllocation.StockItemName
+    Public Property SerialNos As List(Of ISerialNumber) = New List(Of ISerialNumber) Implements IAccountingAllocation.SerialNos
+
 End Class

@@ -14,7 +14,7 @@ Public Class AccountingAllocations
 
         Dim sqlString As String = ""
 
-        For Each acctAlloc As IAccountingAllocation In Items
+        For Each acctAlloc As AccountingAllocation In Items
 
             sqlString += String.Format(DRADERELQueries.ACCTALLOC, acctAlloc.VouchersID, acctAlloc.ID, acctAlloc.LedgerID, acctAlloc.Amount, acctAlloc.IsNormalCalculationSet) + Environment.NewLine
 
@@ -29,9 +29,9 @@ Public Class AccountingAllocations
     Public ReadOnly Property TotalAmount(Optional ByVal IsPos As Boolean = False) As Decimal Implements IAccountingAllocations.TotalAmount
         Get
             If IsPos Then
-                Return Me.FindAll(New Predicate(Of IAccountingAllocation)(Function(item) item.DeemedPositive = True)).Sum(Function(v) v.Amount)
+                Return Me.FindAll(New Predicate(Of IAccountingAllocation)(Function(item) item.IsDeemedPositive = True)).Sum(Function(v) v.Amount)
             Else
-                Return Me.FindAll(New Predicate(Of IAccountingAllocation)(Function(item) item.DeemedPositive = False)).Sum(Function(v) v.Amount)
+                Return Me.FindAll(New Predicate(Of IAccountingAllocation)(Function(item) item.IsDeemedPositive = False)).Sum(Function(v) v.Amount)
             End If
         End Get
     End Property
@@ -61,7 +61,7 @@ Public Class AccountingAllocations
             Return False
         End If
         For i As Integer = 0 To V1.Count - 1
-            If Not (V1(i) = V2(i)) Then
+            If Not (CObj(V1(i)) = CObj(V2(i))) Then
                 Return False
             End If
         Next
@@ -73,5 +73,12 @@ Public Class AccountingAllocations
     End Operator
 
 #End Region
+
+    ''' <summary>
+    ''' The SQL that saves the lines (GetSQLString).
+    ''' </summary>
+    Public Function GetSQL() As String Implements IAccountingAllocations.GetSQL
+        Return GetSQLString()
+    End Function
 
 End Class

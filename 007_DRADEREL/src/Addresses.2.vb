@@ -16,7 +16,7 @@ Public Class Addresses
     Friend Function GetSQLString() As String
         Dim sqlString As String = ""
         For Each a As Address In Items
-            sqlString += String.Format(DRADERELQueries.VOUCHERADDRESS, a.VouchersID, a.Name, a.Index) + Environment.NewLine
+            sqlString += String.Format(DRADERELQueries.VOUCHERADDRESS, a.VouchersID, a.Value, a.Index) + Environment.NewLine
         Next a
         Return sqlString
 

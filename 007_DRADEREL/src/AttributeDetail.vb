@@ -135,4 +135,11 @@ Imports BELMEVEL
     End Operator
 
 
+    ''' <summary>
+    ''' The attribute written outside an inventory line.
+    ''' </summary>
+    Friend Function GetXmlNonInventory() As String
+        Return GetXML()
+    End Function
+
 End Class

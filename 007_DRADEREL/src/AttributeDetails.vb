@@ -70,7 +70,7 @@ Public Class AttributeDetails
 
         For Each item As AttributeDetail In Me
             ' Every attribute is saved under the same batch and stock item ids.
-            item.Save(BatchID, StockItemID)
+            item.InternalSave(BatchID, StockItemID)
         Next
 
     End Sub

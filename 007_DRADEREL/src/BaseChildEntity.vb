@@ -336,4 +336,40 @@
 
 #End Region
 
+#Region " Row keys "
+
+    ''' <summary>
+    ''' The ID of the voucher this entity belongs to (0 while it has none).
+    ''' </summary>
+    Public ReadOnly Property VouchersID() As Integer
+        Get
+            If mParentVoucher Is Nothing Then Return 0
+            Return mParentVoucher.PrimaryKeyID
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The entity's own row ID (PrimaryKeyID).
+    ''' </summary>
+    Public Property ID() As Integer
+        Get
+            Return mPrimaryKeyID
+        End Get
+        Set(ByVal value As Integer)
+            mPrimaryKeyID = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' The entity's position among its siblings, saved with the row.
+    ''' </summary>
+    Public Property Index() As Integer
+
+#End Region
+
+    ''' <summary>
+    ''' Whether Save writes a new row (modeAdd) or updates the loaded one (modeAlter).
+    ''' </summary>
+    Public Property Mode() As BaseFunctions.enumMode
+
 End Class

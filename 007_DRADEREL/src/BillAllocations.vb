@@ -24,7 +24,7 @@ Public Class BillAllocations
     Friend Function GetSQLString() As String
         Dim sqlString As String = ""
         For Each billalloc As BillAllocation In Items
-            sqlString += String.Format(DRADERELQueries.BILLALLOC, billalloc.VouchersID, billalloc.Name, billalloc.BillType, billalloc.BillCreditPeriod, billalloc.BillCreditPeriodString, billalloc.Amount, billalloc.BillDate, billalloc.ForeignAmount) + Environment.NewLine
+            sqlString += String.Format(DRADERELQueries.BILLALLOC, billalloc.VouchersID, billalloc.Name, billalloc.BillType, billalloc.BillCreditPeriod, billalloc.BillCreditPeriod, billalloc.Amount, billalloc.BillDate, billalloc.ForexAmount) + Environment.NewLine
         Next
         Return sqlString
     End Function
@@ -43,7 +43,7 @@ Public Class BillAllocations
             Return False
         End If
         For i As Integer = 0 To V1.Count - 1
-            If Not (V1(i) = V2(i)) Then
+            If Not (CObj(V1(i)) = CObj(V2(i))) Then
                 Return False
             End If
         Next

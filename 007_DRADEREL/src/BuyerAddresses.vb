@@ -16,7 +16,7 @@ Public Class BuyerAddresses
     Friend Function GetSQLString() As String
         Dim SQLString As String = ""
         For Each ba As BuyerAddress In Items
-            SQLString += String.Format(DRADERELQueries.BUYERADDRESS, ba.VouchersID, ba.Name, ba.Index) + Environment.NewLine
+            SQLString += String.Format(DRADERELQueries.BUYERADDRESS, ba.VouchersID, ba.BuyerAddress, ba.Index) + Environment.NewLine
         Next
         Return SQLString
     End Function

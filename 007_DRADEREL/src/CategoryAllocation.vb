@@ -132,4 +132,11 @@ Public Class CategoryAllocation : Inherits BaseChildEntity : Implements ICategor
     End Operator
 #End Region
 
+    Public Property Description As String
+    ''' <summary>
+    ''' Whether the category may go negative.
+    ''' </summary>
+    Public Property TrackNegative As Boolean
+    Public Property IsNormalCalculationsSet As Boolean
+
 End Class

@@ -25,8 +25,8 @@ Public Class CategoryAllocations
 
     Friend Function GetSQLString(Optional ByVal CurrencyID As Int32 = 1, Optional ByVal ConversionRate As Decimal = 0) As String
         Dim sqlString As String = ""
-        For Each ca As ICategoryAllocation In Items
-            sqlString += String.Format(DRADERELQueries.VOUCHERCATEGORY, ca.VouchersID, ca.Name, ca.Description, ca.TrackNegative, CurrencyID, ConversionRate, ca.IsNormalCalculationsSet) + Environment.NewLine
+        For Each ca As CategoryAllocation In Items
+            sqlString += String.Format(DRADERELQueries.VOUCHERCATEGORY, ca.VouchersID, ca.Category, ca.Description, ca.TrackNegative, CurrencyID, ConversionRate, ca.IsNormalCalculationsSet) + Environment.NewLine
         Next
         Return sqlString
     End Function
@@ -45,7 +45,7 @@ Public Class CategoryAllocations
             Return False
         End If
         For i As Integer = 0 To V1.Count - 1
-            If Not (V1(i) = V2(i)) Then
+            If Not (CObj(V1(i)) = CObj(V2(i))) Then
                 Return False
             End If
         Next

@@ -9,8 +9,8 @@ Public Class CostCentreAllocations
     Implements ICostCentreAllocations
     Public ReadOnly Property TotalAmount() As Decimal Implements ICostCentreAllocations.TotalAmount
         Get
-            Dim positive As Decimal = CDec(TPLUSPLUS.DB.ExecuteScalar("SELECT SUM(A.Amount) FROM CostCentreAllocation A WHERE A.Vouchersid=" & Me.ParentVoucher.VouchersID & " AND (A.DeemedPositive='true' OR A.DeemedPositive>0)"))
-            Dim negative As Decimal = CDec(TPLUSPLUS.DB.ExecuteScalar("SELECT SUM(A.Amount) FROM CostCentreAllocation A WHERE A.Vouchersid=" & Me.ParentVoucher.VouchersID & " AND (A.DeemedPositive='false' OR A.DeemedPositive=0)"))
+            Dim positive As Decimal = CDec(TPLUSPLUS.DB.ExecuteScalar("SELECT SUM(A.Amount) FROM CostCentreAllocation A WHERE A.Vouchersid=" & Me.ParentVoucher.PrimaryKeyID & " AND (A.DeemedPositive='true' OR A.DeemedPositive>0)"))
+            Dim negative As Decimal = CDec(TPLUSPLUS.DB.ExecuteScalar("SELECT SUM(A.Amount) FROM CostCentreAllocation A WHERE A.Vouchersid=" & Me.ParentVoucher.PrimaryKeyID & " AND (A.DeemedPositive='false' OR A.DeemedPositive=0)"))
             Return positive - negative
         End Get
     End Property
@@ -52,7 +52,7 @@ Public Class CostCentreAllocations
             Return False
         End If
         For i As Integer = 0 To V1.Count - 1
-            If Not (V1(i) = V2(i)) Then
+            If Not (CObj(V1(i)) = CObj(V2(i))) Then
                 Return False
             End If
         Next

@@ -24,16 +24,18 @@ Namespace Global.TPLUSPLUS
         End Property
         Private mConnectionString As String
 
-        Public Function ExecuteNonQuery(ByVal sql As String) As Integer
+        Public Function ExecuteNonQuery(ByVal sql As String, Optional ByVal parameters As IDictionary(Of String, Object) = Nothing) As Integer
             If String.IsNullOrEmpty(sql) Then Return 0
             Using cn As New SqlConnection(ConnectionString), cmd As New SqlCommand(sql, cn)
+                AddParameters(cmd, parameters)
                 cn.Open()
                 Return cmd.ExecuteNonQuery()
             End Using
         End Function
 
-        Public Function ExecuteScalar(ByVal sql As String) As Object
+        Public Function ExecuteScalar(ByVal sql As String, Optional ByVal parameters As IDictionary(Of String, Object) = Nothing) As Object
             Using cn As New SqlConnection(ConnectionString), cmd As New SqlCommand(sql, cn)
+                AddParameters(cmd, parameters)
                 cn.Open()
                 Return cmd.ExecuteScalar()
             End Using
@@ -58,6 +60,13 @@ Namespace Global.TPLUSPLUS
             End Using
             Return ds
         End Function
+
+        Private Sub AddParameters(ByVal cmd As SqlCommand, ByVal parameters As IDictionary(Of String, Object))
+            If parameters Is Nothing Then Return
+            For Each p As KeyValuePair(Of String, Object) In parameters
+                cmd.Parameters.AddWithValue(p.Key, If(p.Value, DBNull.Value))
+            Next
+        End Sub
 
     End Module
 

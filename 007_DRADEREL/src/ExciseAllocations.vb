@@ -31,7 +31,7 @@ Public Class ExciseAllocations
 
     Friend Function GetSQLString() As String
         Dim sqlString As String = ""
-        For Each excise As IExciseAllocation In Items
+        For Each excise As ExciseAllocation In Items
             sqlString &= String.Format(DRADERELQueries.EXCISEALLOC, excise.InventoryID, excise.FromDate, excise.ToDate, excise.Description, excise.Code)
         Next
         Return sqlString
@@ -51,7 +51,7 @@ Public Class ExciseAllocations
             Return False
         End If
         For i As Integer = 0 To V1.Count - 1
-            If Not (V1(i) = V2(i)) Then
+            If Not (CObj(V1(i)) = CObj(V2(i))) Then
                 Return False
             End If
         Next

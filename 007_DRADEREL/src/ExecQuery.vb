@@ -20,6 +20,11 @@ Namespace Global.BELMEVEL
         ''' </summary>
         Public Property SQL() As String
 
+        ''' <summary>
+        ''' The values SQL takes as parameters (name, value).
+        ''' </summary>
+        Public ReadOnly Property Parameters As New Dictionary(Of String, Object)
+
         Public Sub New()
             mTable = mLastResult
         End Sub
@@ -38,6 +43,7 @@ Namespace Global.BELMEVEL
         ''' </summary>
         Public Sub NewQuery()
             SQL = Nothing
+            Parameters.Clear()
         End Sub
 
         ''' <summary>
@@ -45,7 +51,7 @@ Namespace Global.BELMEVEL
         ''' </summary>
         Public Function Execute() As Boolean
             If String.IsNullOrEmpty(SQL) Then Return False
-            TPLUSPLUS.DB.ExecuteNonQuery(SQL)
+            TPLUSPLUS.DB.ExecuteNonQuery(SQL, Parameters)
             Return True
         End Function
 

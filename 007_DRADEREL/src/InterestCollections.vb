@@ -20,7 +20,7 @@ Public Class InterestCollections
 
     Friend Function GetSQLString() As String
         Dim sqlString As String = ""
-        For Each intColl As IInterestCollection In Items
+        For Each intColl As InterestCollection In Items
             sqlString += String.Format(DRADERELQueries.INTERESTCOLLECTION, intColl.LedgerID, intColl.VouchersID, intColl.ID, intColl.Billtype, intColl.Name, intColl.Amount) + Environment.NewLine
         Next
         Return sqlString
@@ -40,7 +40,7 @@ Public Class InterestCollections
             Return False
         End If
         For i As Integer = 0 To V1.Count - 1
-            If Not (V1(i) = V2(i)) Then
+            If Not (CObj(V1(i)) = CObj(V2(i))) Then
                 Return False
             End If
         Next

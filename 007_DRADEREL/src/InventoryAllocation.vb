@@ -62,12 +62,34 @@ Imports BELMEVEL
     End Property
 
     ''' <summary>
-    ''' Takes the stock item's name and ID from ItemAccount, when one is set.
+    ''' Takes the stock item's name from ItemAccount, when one is set.
     ''' </summary>
     Public Sub ToStockItem() Implements IInventoryAllocation.ToStockItem
         If ItemAccount Is Nothing Then Return
         StockItemName = ItemAccount.Name
-        StockItemID = ItemAccount.ID
     End Sub
+
+    ''' <summary>
+    ''' The accounting lines of this item line (the same list as List_AccountingAllocations).
+    ''' </summary>
+    Public ReadOnly Property AccountingAllocations As IAccountingAllocations
+        Get
+            Return List_AccountingAllocations
+        End Get
+    End Property
+
+    Public Property LedgerID As Integer
+    Public Property ReferenceID As Integer
+    Public Property ReferenceAllocation As Integer
+    Public Property AdditionalCost As Decimal
+    ''' <summary>
+    ''' The VAT tax classification of the line.
+    ''' </summary>
+    Public Property Taxclassification As Integer Implements IInventoryAllocation.Taxclassification
+    Public ReadOnly Property VatClassification As Integer
+        Get
+            Return Taxclassification
+        End Get
+    End Property
 
 End Class

@@ -56,13 +56,13 @@ Public Class InventoryAllocations
     End Property
     Public ReadOnly Property TotalAmount() As Decimal Implements IInventoryAllocations.TotalAmount
         Get
-            Return CDec(TPLUSPLUS.DB.ExecuteScalar("SELECT SUM(A.Amount) FROM InventoryAllocation A WHERE A.Vouchersid=" & Me.ParentVoucher.VouchersID & " "))
+            Return CDec(TPLUSPLUS.DB.ExecuteScalar("SELECT SUM(A.Amount) FROM InventoryAllocation A WHERE A.Vouchersid=" & Me.ParentVoucher.PrimaryKeyID & " "))
         End Get
     End Property
 
     Public ReadOnly Property IsMRPRate() As Boolean Implements IInventoryAllocations.IsMRPRate
         Get
-            With DB.Fill(DRADERELQueries.MRPRATEQUERY(Me.ParentVoucher.VouchersID))
+            With DB.Fill(DRADERELQueries.MRPRATEQUERY(Me.ParentVoucher.PrimaryKeyID))
                 If .Read Then
                     Return CBool(CType(.GetValue(0), Int32)) 'SQL Server returns a 32-bit integer. No need to check > 0
                 End If
@@ -106,4 +106,11 @@ Public Class InventoryAllocations
     Public Overrides Sub ListModified(sender As Object, e As System.ComponentModel.ListChangedEventArgs)
         MyBase.ListModified(sender, e)
     End Sub
+    ''' <summary>
+    ''' The SQL that saves the lines (GetSQLString).
+    ''' </summary>
+    Public Function GetSQL() As String Implements IInventoryAllocations.GetSQL
+        Return GetSQLString()
+    End Function
+
 End Class

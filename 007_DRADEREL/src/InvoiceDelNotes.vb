@@ -16,7 +16,7 @@ Public Class InvoiceDelNotes
     Friend Function GetSQLString() As String
         Dim sqlString As String = ""
         For Each invDelNote As InvoiceDelNote In Items
-            sqlString += String.Format(DRADERELQueries.INVOICEDELNOTES, invDelNote.VouchersID, invDelNote.Name, invDelNote.Index) + Environment.NewLine
+            sqlString += String.Format(DRADERELQueries.INVOICEDELNOTES, invDelNote.VouchersID, invDelNote.ShipDeliveryNote, invDelNote.Index) + Environment.NewLine
         Next
         Return sqlString
     End Function

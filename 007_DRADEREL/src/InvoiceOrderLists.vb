@@ -16,7 +16,7 @@ Public Class InvoiceOrderLists
     Friend Function GetSQLString() As String
         Dim sqlString As String = ""
         For Each invordlist As InvoiceOrderList In Items
-            sqlString += String.Format(DRADERELQueries.INVOICEORDERLISTS, invordlist.VouchersID, invordlist.ID, invordlist.Name,
+            sqlString += String.Format(DRADERELQueries.INVOICEORDERLISTS, invordlist.VouchersID, invordlist.ID, invordlist.PurchaseOrderNo,
                         invordlist.Index) + Environment.NewLine
         Next
         Return sqlString

@@ -15,7 +15,7 @@ Public Class InvoiceQuotationLists
     Friend Function GetSQLString() As String
         Dim sqlString As String = ""
         For Each invOrderList As InvoiceQuotationList In Items
-            sqlString += String.Format(DRADERELQueries.INVOICEQUOTATIONLISTS, invOrderList.VouchersID, invOrderList.ID, invOrderList.Name, invOrderList.Index) + Environment.NewLine
+            sqlString += String.Format(DRADERELQueries.INVOICEQUOTATIONLISTS, invOrderList.VouchersID, invOrderList.ID, invOrderList.QuotationNo, invOrderList.Index) + Environment.NewLine
         Next
 
         Return sqlString

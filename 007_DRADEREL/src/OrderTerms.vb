@@ -16,7 +16,7 @@ Public Class OrderTerms
     Friend Function GetSQLString() As String
         Dim sqlString As String = ""
         For Each ot As OrderTerm In Items
-            sqlString += String.Format(DRADERELQueries.ORDERTERMS, ot.VouchersID, ot.Name, ot.Index) + Environment.NewLine
+            sqlString += String.Format(DRADERELQueries.ORDERTERMS, ot.VouchersID, ot.OrderTerms, ot.Index) + Environment.NewLine
         Next
         Return sqlString
     End Function

@@ -97,4 +97,24 @@ Public Class SerialNumber
     Public Shared Operator <>(ByVal v1 As SerialNumber, ByVal v2 As SerialNumber) As Boolean
         Return v1.Name <> v2.Name
     End Operator
+#Region " SQL data "
+    ''' <summary>
+    ''' Alter: updates this serial number's row.
+    ''' </summary>
+    Private Sub setSQLData(ByVal Reader As ExecQuery)
+        Reader.SQL = "UPDATE BatchSerialNumbers SET Name = @Name WHERE BatchSerialNumbersID = @ID"
+        Reader.Parameters("@Name") = mName
+        Reader.Parameters("@ID") = Me.ID
+    End Sub
+
+    ''' <summary>
+    ''' Add: inserts the serial number under its batch (the parent batch allocation's row).
+    ''' </summary>
+    Private Sub setSQLData1(ByVal Reader As ExecQuery)
+        Reader.SQL = "INSERT INTO BatchSerialNumbers (BatchAllocationsID, Name) VALUES (@BatchID, @Name)"
+        Reader.Parameters("@BatchID") = If(TypeOf Me.Parent Is BaseChildEntity, CType(Me.Parent, BaseChildEntity).ID, 0)
+        Reader.Parameters("@Name") = mName
+    End Sub
+#End Region
+
 End Class

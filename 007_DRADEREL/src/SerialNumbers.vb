@@ -55,7 +55,7 @@ Public Class SerialNumbers
             Return False
         End If
         For i As Integer = 0 To V1.Count - 1
-            If Not (V1(i) = V2(i)) Then
+            If Not (CObj(V1(i)) = CObj(V2(i))) Then
                 Return False
             End If
         Next

@@ -39,6 +39,18 @@ Imports System.Globalization
     Private mCreditPeriodString As String
     Private mCreditPeriod As Date
     Private mTDSLedger As String
+    Private Const hundred As Decimal = 100D
+    Private Const oneHundred As Decimal = 100D
+
+    ''' <summary>
+    ''' The date tax rates are looked up for: the voucher's date, else today.
+    ''' </summary>
+    Private ReadOnly Property currentDate() As Date
+        Get
+            If ParentVoucher IsNot Nothing Then Return ParentVoucher.VoucherDate
+            Return Date.Today
+        End Get
+    End Property
     Private mIncomeTax As Decimal
     Private mServiceTaxPartyAccount As ILedger
     Private mAddlEduSurchargeAmount As Decimal

@@ -18,8 +18,8 @@ Public Class TaxBillAllocations
     Friend Function GetSQLString() As String
         Dim Sqlstring As String = ""
         For Each TaxBillAlloc As TaxBillAllocation In Items
-            Sqlstring += String.Format(DRADERELQueries.BILLTAXALLOC, TaxBillAlloc.VouchersID, TaxBillAlloc.BillName, TaxBillAlloc.BillType,
-                        TaxBillAlloc.BillCreditPeriod, TaxBillAlloc.Amount) + Environment.NewLine
+            Sqlstring += String.Format(DRADERELQueries.BILLTAXALLOC, TaxBillAlloc.VouchersID, TaxBillAlloc.Name, TaxBillAlloc.BillType,
+                        TaxBillAlloc.CreditPeriodString, TaxBillAlloc.Amount) + Environment.NewLine
         Next
         Return Sqlstring
     End Function
@@ -38,7 +38,7 @@ Public Class TaxBillAllocations
             Return False
         End If
         For i As Integer = 0 To V1.Count - 1
-            If Not (V1(i) = V2(i)) Then
+            If Not (CObj(V1(i)) = CObj(V2(i))) Then
                 Return False
             End If
         Next

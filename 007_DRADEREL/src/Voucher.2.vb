@@ -107,6 +107,8 @@ Public Class Voucher
     Private _IsItemInvoice As Boolean
 
     Private m_View As IVoucherView
+    ' Looks up transaction classes by name (GetVoucherTypeAbbr).
+    Private eClass As New SqlTableQuery
     Private m_Action As String
 #End Region
 
@@ -1934,7 +1936,7 @@ Public Overridable Sub Delete() Implements IVoucher.Delete
     End Function
 
     Private Sub AfterPropertyChanged(ByVal sender As Object, ByVal e As ComponentModel.PropertyChangedEventArgs)
-        If TypeOf sender Is eCurrency Then
+        If TypeOf sender Is ICurrency Then
 
         End If
 

@@ -57,4 +57,6 @@ Public Interface IAccountingAllocation
     ReadOnly Property List_InterestCollections() As IInterestCollections
     Property TypeOfTaxPayment() As eTypeOfTaxPayment
 
+    Property StockItemName() As String
+    Property SerialNos() As List(Of ISerialNumber)
 End Interface

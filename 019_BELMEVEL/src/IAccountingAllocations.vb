@@ -6,4 +6,8 @@ Public Interface IAccountingAllocations
     Function GetXML() As String
     Function IsValid() As Boolean
     ReadOnly Property TotalAmount(Optional ByVal IsPos As Boolean = False) As Decimal
+    ''' <summary>
+    ''' The SQL that saves the lines.
+    ''' </summary>
+    Function GetSQL() As String
 End Interface

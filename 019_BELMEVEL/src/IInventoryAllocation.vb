@@ -74,4 +74,5 @@ Public Interface IInventoryAllocation
     Property KeepNoStock() As Boolean
     Property MeasurementUnit() As IMeasurementUnit
     Property SerialNos() As List(Of ISerialNumber)
+    Property Taxclassification() As Integer
 End Interface

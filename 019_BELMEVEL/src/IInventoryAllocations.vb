@@ -8,4 +8,8 @@ Public Interface IInventoryAllocations
     ReadOnly Property TotalAmount() As Decimal
     ReadOnly Property IsMRPRate() As Boolean
     ReadOnly Property IsAllItemsofSameVatTaxclassification(ByVal Taxclassification As Integer) As Boolean
+    ''' <summary>
+    ''' The SQL that saves the lines.
+    ''' </summary>
+    Function GetSQL() As String
 End Interface

@@ -1,0 +1,14 @@
+''' <summary>
+''' The event log of database changes.
+''' </summary>
+Public Class ClsEventLogger
+
+    ''' <summary>
+    ''' Records the statement in the trace log and returns it to be run.
+    ''' </summary>
+    Public Shared Function GetEventDetails(ByVal sql As String) As String
+        Trace.WriteLine("DRADEREL: " & sql)
+        Return sql
+    End Function
+
+End Class
