@@ -48,6 +48,7 @@ Partial Friend Class dlgRegistration
         Dim IPs As ManagementObjectCollection
         Dim IP As ManagementObject
 
+        Try
         mc = New ManagementClass("Win32_NetworkAdapterConfiguration")
         IPs = mc.GetInstances
 
@@ -60,6 +61,11 @@ Partial Friend Class dlgRegistration
             End If
             IP.Dispose()
         Next
+        Catch ex As NotImplementedException
+            ' No WMI under Mono: the first adapter's MAC, written as WMI writes it (00:1A:2B:...).
+            currMAC = If((From nic In System.Net.NetworkInformation.NetworkInterface.GetAllNetworkInterfaces() Let mac = nic.GetPhysicalAddress().GetAddressBytes()
+                          Where mac.Length > 0 Select String.Join(":", mac.Select(Function(b) b.ToString("X2")))).FirstOrDefault(), String.Empty)
+        End Try
 
         Dim bytData(0) As Byte
         Dim currActiveSerial As String = String.Empty

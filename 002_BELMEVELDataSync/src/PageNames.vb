@@ -1,0 +1,4 @@
+''' <summary>Pages of the client's user interface.</summary>
+Public Enum PageNames
+    DataView
+End Enum
