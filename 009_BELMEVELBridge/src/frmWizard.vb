@@ -394,6 +394,23 @@ errhandler:
     End Sub
     Private Sub InsertStateCode()
     End Sub
+    ''' <summary>
+    ''' Sets the wizard up (export): creates the export database Next and Back need, lists the
+    ''' pages' titles in order and shows the first page.
+    ''' </summary>
+    Private Sub frmWizard_Creation()
+        ExportDatabaseStructure()
+        Me.WizardPageSequence = New ArrayList From {New Label With {.Text = "Convert Data"}, New Label With {.Text = "Select the data"}}
+        Me.Label5.Visible = False
+        Me.dtYearStartDate.Visible = False
+        GoToStep(1)
+    End Sub
+    ''' <summary>Sets the wizard up for import: as for export, with the Tally year-start date shown.</summary>
+    Private Sub Frmwizard_Import()
+        frmWizard_Creation()
+        Me.Label5.Visible = True
+        Me.dtYearStartDate.Visible = True
+    End Sub
     Private Sub NextStep()
         Dim bIsMaster As Boolean = False
         Dim mMoveToStep As Integer

@@ -8,8 +8,11 @@ using DevExpress.XtraEditors.Repository;
 
 namespace DevExpress.XtraEditors
 {
-    public class DateEdit : DateTimePicker
+    public class DateEdit : DateTimePicker, ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
+
         private readonly RepositoryItemDateEdit properties = new RepositoryItemDateEdit();
 
         public DateEdit()
@@ -31,7 +34,8 @@ namespace DevExpress.XtraEditors
         public virtual object EditValue
         {
             get { return Value; }
-            set { if (value is DateTime) Value = (DateTime)value; else if (value is string && System.DateTime.TryParse((string)value, out DateTime d)) Value = d; }
+            // an out-of-range date (DateTime.MinValue: no date) shows the nearest allowed date
+            set { if (value is DateTime) Value = new DateTime(Math.Min(Math.Max(((DateTime)value).Ticks, MinDate.Ticks), MaxDate.Ticks)); else if (value is string && System.DateTime.TryParse((string)value, out DateTime d)) Value = d; }
         }
 
         protected virtual void ApplyProperties()

@@ -7,8 +7,11 @@ using DevExpress.XtraEditors.Repository;
 
 namespace DevExpress.XtraEditors
 {
-    public class ProgressBarControl : System.Windows.Forms.ProgressBar
+    public class ProgressBarControl : System.Windows.Forms.ProgressBar, ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
+
         private readonly RepositoryItemProgressBar properties = new RepositoryItemProgressBar();
 
         public ProgressBarControl()

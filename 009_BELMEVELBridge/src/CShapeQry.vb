@@ -1,0 +1,3 @@
+''' <summary>Builder of the shaped (hierarchical) queries of the import.</summary>
+Friend Class CShapeQry
+End Class

@@ -1,0 +1,15 @@
+Imports System.IO
+
+''' <summary>Folders and files the Bridge works with.</summary>
+Public Module Globals
+
+    ''' <summary>The Bridge's own folder (ends with a separator; paths are appended with &amp;).</summary>
+    Public ReadOnly WorkingDirectory As String = AppDomain.CurrentDomain.BaseDirectory
+
+    ''' <summary>The program's folder, where BridgeSetup.exe lives.</summary>
+    Public ReadOnly AppDirectory As String = AppDomain.CurrentDomain.BaseDirectory
+
+    ''' <summary>The conversion database the wizard writes to.</summary>
+    Public ConversionFileName As String
+
+End Module

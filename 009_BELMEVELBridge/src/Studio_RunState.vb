@@ -1,0 +1,5 @@
+''' <summary>Whether the Bridge keeps running or is ending.</summary>
+Public Enum Studio_RunState
+    Running
+    Exiting
+End Enum
