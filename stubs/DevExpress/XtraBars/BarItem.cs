@@ -20,6 +20,10 @@ namespace DevExpress.XtraBars
         public object Tag { get; set; }
         public BarManager Manager { get; internal set; }
         public StateAppearances ItemAppearance { get; } = new StateAppearances();
+        public System.Drawing.Image Glyph { get; set; }
+        public System.Drawing.Image LargeGlyph { get; set; }
+        public int LargeWidth { get; set; }
+        public BarItemPaintStyle PaintStyle { get; set; }
 
         public bool Enabled { get { return enabled; } set { enabled = value; foreach (var t in shown) t.Enabled = value; } }
 

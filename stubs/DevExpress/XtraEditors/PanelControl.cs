@@ -7,8 +7,11 @@ using DevExpress.XtraEditors.Controls;
 
 namespace DevExpress.XtraEditors
 {
-    public class PanelControl : System.Windows.Forms.Panel
+    public class PanelControl : System.Windows.Forms.Panel, System.ComponentModel.ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
+
         private BorderStyles borderStyle;
 
         public PanelControl()

@@ -1,0 +1,8 @@
+// Stand-in for DevExpress.XtraBars.Ribbon.InRibbonGallery (DevExpress.XtraBars.Ribbon): the
+// gallery shown inside a RibbonGalleryBarItem.
+namespace DevExpress.XtraBars.Ribbon
+{
+    public class InRibbonGallery : BaseGallery
+    {
+    }
+}

@@ -1,0 +1,31 @@
+// Stand-in for DevExpress.XtraBars.Ribbon.RibbonControl (DevExpress.XtraBars.Ribbon): a TabControl
+// docked at the top, one tab per RibbonPage; the page's groups show buttons for their items.
+using System.Collections.Generic;
+using System.ComponentModel;
+using System.Windows.Forms;
+
+namespace DevExpress.XtraBars.Ribbon
+{
+    public class RibbonControl : TabControl, ISupportInitialize
+    {
+        public RibbonControl() { Dock = DockStyle.Top; Height = 94; }
+
+        public BarButtonItem ExpandCollapseItem { get; } = new BarButtonItem();
+        public List<BarItem> Items { get; } = new List<BarItem>();
+        public List<BarItem> QuickToolbarItemLinks { get; } = new List<BarItem>();
+        public List<RibbonPageCategory> PageCategories { get; } = new List<RibbonPageCategory>();
+        public TabPageCollection Pages { get { return TabPages; } }
+        public int MaxItemId { get; set; }
+        public int OptionsMenuMinWidth { get; set; }
+        public int RecommendedRibbonHeight { get; set; }
+
+        public RibbonPage SelectedPage
+        {
+            get { return SelectedTab as RibbonPage; }
+            set { SelectedTab = value; }
+        }
+
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+}

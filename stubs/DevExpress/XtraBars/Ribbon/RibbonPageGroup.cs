@@ -1,0 +1,23 @@
+// Stand-in for DevExpress.XtraBars.Ribbon.RibbonPageGroup (DevExpress.XtraBars.Ribbon): a captioned
+// group of a ribbon page; each linked item is a button (sub menus and galleries drop down).
+using System.Windows.Forms;
+
+namespace DevExpress.XtraBars.Ribbon
+{
+    public class RibbonPageGroup : GroupBox
+    {
+        private readonly FlowLayoutPanel panel = new FlowLayoutPanel { Location = new System.Drawing.Point(3, 16), AutoSize = true, WrapContents = false };
+
+        public RibbonPageGroup()
+        {
+            AutoSize = true;
+            AutoSizeMode = AutoSizeMode.GrowAndShrink;
+            Controls.Add(panel);
+            ItemLinks = new RibbonPageGroupItemLinkCollection(panel);
+        }
+
+        public RibbonPageGroupItemLinkCollection ItemLinks { get; private set; }
+        public bool AllowTextClipping { get; set; } = true;
+        public bool ShowCaptionButton { get; set; } = true;
+    }
+}

@@ -1,0 +1,27 @@
+// Stand-in for DevExpress.XtraBars.Ribbon.RibbonPageGroupItemLinkCollection (DevExpress.XtraBars.Ribbon):
+// the items of a ribbon group; each becomes a button: a plain item raises ItemClick, an item
+// with a menu (sub item, gallery) shows that menu.
+using System.Collections.ObjectModel;
+using System.Windows.Forms;
+
+namespace DevExpress.XtraBars.Ribbon
+{
+    public class RibbonPageGroupItemLinkCollection : Collection<BarItem>
+    {
+        private readonly Control host;
+        internal RibbonPageGroupItemLinkCollection(Control host) { this.host = host; }
+
+        protected override void InsertItem(int index, BarItem item)
+        {
+            base.InsertItem(index, item);
+            var button = new Button { Text = item.Caption, AutoSize = true, Image = item.LargeGlyph ?? item.Glyph, TextImageRelation = TextImageRelation.ImageAboveText };
+            button.Click += delegate
+            {
+                var entry = item.CreateToolStripItem() as ToolStripMenuItem;
+                if (entry == null || !entry.HasDropDownItems) { item.PerformClick(); return; }
+                entry.DropDown.Show(button, 0, button.Height);
+            };
+            host.Controls.Add(button);
+        }
+    }
+}
