@@ -24,6 +24,8 @@ namespace DevExpress.Utils
         public Color BorderColor { get; set; }
         public Font Font { get { return font; } set { font = value; Options.UseFont = value != null; OnChanged(); } }
         public Image Image { get; set; }
+        public int FontSizeDelta { get; set; }
+        public FontStyle FontStyleDelta { get; set; }
         public System.Drawing.Drawing2D.LinearGradientMode GradientMode { get; set; }
         public TextOptions TextOptions { get; private set; }
         public AppearanceOptions Options { get; private set; }

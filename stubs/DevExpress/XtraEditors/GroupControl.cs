@@ -21,6 +21,7 @@ namespace DevExpress.XtraEditors
 
         public AppearanceObject Appearance { get; private set; }
         public AppearanceObject AppearanceCaption { get; private set; }
+        public AppearanceObject FooterAppearance { get; } = new AppearanceObject();
         public UserLookAndFeel LookAndFeel { get; private set; }
         public DevExpress.XtraEditors.Controls.BorderStyles BorderStyle { get; set; }
         public Locations CaptionLocation { get; set; }

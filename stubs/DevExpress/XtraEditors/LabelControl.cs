@@ -31,5 +31,8 @@ namespace DevExpress.XtraEditors
         public System.Windows.Forms.Orientation LineOrientation { get; set; }
         public bool ShowLineShadow { get; set; }
         public bool AllowHtmlString { get; set; }
+        public System.Drawing.Drawing2D.DashStyle LineStyle { get; set; }
+        public System.Drawing.Color LineColor { get; set; }
+        public System.Windows.Forms.Padding ImagePadding { get; set; }
     }
 }

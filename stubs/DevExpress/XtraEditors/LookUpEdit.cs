@@ -31,6 +31,22 @@ namespace DevExpress.XtraEditors
         public event EventHandler EditValueChanged;
         public string ErrorText { get; set; }
 
+        /// <summary>The index of the selected row (SelectedIndex).</summary>
+        public int ItemIndex { get { return SelectedIndex; } set { SelectedIndex = value; } }
+
+        /// <summary>Enter moves the focus to the next control.</summary>
+        public bool EnterMoveNextControl { get; set; }
+
+        protected override void OnKeyDown(KeyEventArgs e)
+        {
+            base.OnKeyDown(e);
+            if (EnterMoveNextControl && e.KeyCode == Keys.Enter && !e.Handled && Parent != null)
+            {
+                Parent.SelectNextControl(this, !e.Shift, true, true, true);
+                e.Handled = true;
+            }
+        }
+
         /// <summary>
         /// The selected row's ValueMember value; a value not (yet) in the list is kept and given
         /// back, as the editor keeps its value apart from its list.

@@ -18,5 +18,6 @@ namespace DevExpress.XtraEditors
         public AppearanceObject Appearance { get; private set; }
         public UserLookAndFeel LookAndFeel { get; private set; }
         public new BorderStyles BorderStyle { get; set; }
+        public System.Windows.Forms.Control SplitGroupPanel { get; set; }
     }
 }

@@ -36,6 +36,7 @@ namespace DevExpress.XtraEditors.Repository
         public string AccessibleDescription { get; set; }
         public string Name { get; set; }
         public object Tag { get; set; }
+        public DevExpress.XtraEditors.DXErrorProvider.ErrorIconType InvalidValueIconType { get; set; }
 
         public void BeginInit() { }
         public void EndInit() { OnPropertiesChanged(); }

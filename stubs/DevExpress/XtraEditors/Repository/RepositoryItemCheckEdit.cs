@@ -18,6 +18,8 @@ namespace DevExpress.XtraEditors.Repository
         public object ValueGrayed { get; set; }
         public System.Windows.Forms.ImageList Images { get; set; }
         public int ImageIndexChecked { get; set; } = -1;
+        public object ImageList { get; set; }
+        public int ImageIndex { get; set; } = -1;
         public int ImageIndexUnchecked { get; set; } = -1;
     }
 }

@@ -19,5 +19,6 @@ namespace DevExpress.XtraEditors.Repository
         // Set by the program's date editors on these Properties (stored).
         public string CustomFormat { get; set; }
         public object PickDate { get; set; }
+        public string EditMask { get { return Mask.EditMask; } set { Mask.EditMask = value; OnPropertiesChanged(); } }
     }
 }

@@ -24,6 +24,7 @@ namespace DevExpress.XtraEditors.Repository
         public int PopupWidth { get; set; }
         public bool ImmediatePopup { get; set; }
         public bool AutoExpandAllNodes { get; set; }
+        public int SortColumnIndex { get; set; }
 
         /// <summary>The value of field fieldName in row rowIndex of the data source.</summary>
         public object GetDataSourceValue(string fieldName, int rowIndex)

@@ -14,5 +14,6 @@ namespace DevExpress.XtraEditors.Repository
         public bool AcceptsReturn { get; set; } = true;
         public bool AcceptsTab { get; set; }
         public int LinesCount { get; set; }
+        public string Caption { get; set; }
     }
 }
