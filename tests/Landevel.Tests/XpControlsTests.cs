@@ -311,4 +311,18 @@ namespace Landevel.Tests
             }
         }
     }
+
+    public class SeparatorLabelTests
+    {
+        [Fact]
+        public void Paint_DrawsTheLineAcrossTheMiddle()
+        {
+            using (var label = new SeparatorLabel { AutoSize = false, Width = 100, Height = 10, Text = "", LineColor = System.Drawing.Color.Red })
+            using (var bmp = new System.Drawing.Bitmap(100, 10))
+            {
+                label.DrawToBitmap(bmp, new System.Drawing.Rectangle(0, 0, 100, 10));
+                Assert.Equal(System.Drawing.Color.Red.ToArgb(), bmp.GetPixel(50, 5).ToArgb());
+            }
+        }
+    }
 }
