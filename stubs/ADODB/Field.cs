@@ -30,6 +30,9 @@ namespace ADODB
             }
         }
 
+        /// <summary>A field read as text gives its value, as the COM field's default property does (rs!Name).</summary>
+        public static explicit operator string(Field field) { return Convert.ToString(field.Value); }
+
         internal static DataTypeEnum AdoType(Type type)
         {
             if (type == typeof(string)) return DataTypeEnum.adVarWChar;
