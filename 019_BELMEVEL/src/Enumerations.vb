@@ -155,19 +155,6 @@ Public Enum eExciseRule
     CT3 = 6
 End Enum
 
-''' <summary>
-''' Values are implicit, so DialogCancel is 0 and S_OK is 3. Inserting a member renumbers every
-''' member after it.
-''' </summary>
-Public Enum eOpenCompanyResult
-    DialogCancel
-    InvalidFile
-    LoginFailed
-    S_OK
-    FileIsReadOnly
-    FileDoesNotExist
-End Enum
-
 Public Enum eCommissionType
     AsFlatRate = 0
     AsPercent = 1
@@ -278,6 +265,7 @@ Public Enum eAppearanceOfNames
     AliasOnly = 2
     NameAlias = 0
     NameOnly = 3
+    AliasAndOriginal = 4
 End Enum
 
 Public Enum eRefreshID
@@ -304,6 +292,8 @@ Public Enum eRefreshID
     Machine
     WorkCenter
     Sequence
+    None = NA
+    ItemAttributeView
 End Enum
 
 ''' <summary>
@@ -376,6 +366,17 @@ Public Enum MultiUserSecurity
     Attributes
     AttributesDetails
     LCMaster
+    NOT_AVAILABLE = 0
+    Designation = Payroll_Designation
+    Employee = Payroll_Employee
+    EmployeeLoan = Payroll_EmployeeLoan
+    LoanLeaveMaster = Payroll_Loan
+    LocationMaster = Payroll_Location
+    Ledgers = Ledger
+    entityCurrency = Currency
+    E_WorkCenter = WorkCenter
+    Masters = Sequence + 1
+    EssentialMaster
 End Enum
 
 ''' <summary>
@@ -432,6 +433,9 @@ Public Enum eNature
     Expenses = 2
     Income = 3
     Liabilities = 4
+    Asset = Assets
+    Expense = Expenses
+    Liability = Liabilities
 End Enum
 
 Public Enum eRoundingMethods
@@ -596,6 +600,7 @@ Public Enum eEntryStyle
     QuickReceipt = 2
     CommissionJournal = 3
     PayRoll = 4
+    [Default] = Normal
 End Enum
 
 Public Enum eMethodOfAllocation

@@ -1,8 +1,6 @@
 namespace BELMEVEL.Reports.Collection.ServiceTaxPayables
 {
   using System;
-  using BELMEVEL.Extensions;
-  using BELMEVEL.ReportAPI;
 
   /// <summary>
   /// Row representing Voucher
@@ -91,6 +89,13 @@ namespace BELMEVEL.Reports.Collection.ServiceTaxPayables
     {
       get { return mTotalPayable; }
       set { mTotalPayable = value; }
+    }
+
+    decimal mVocAmount;
+    public decimal VocAmount
+    {
+      get { return mVocAmount; }
+      set { mVocAmount = value; }
     }
 
     decimal mCessPayable;
