@@ -188,7 +188,7 @@ Public Class UpdateSQLDatabase
 
         rsMaster.Open(sSql, cnTarget, ADODB.CursorTypeEnum.adOpenDynamic)
         tMaster = cTarget.Tables(tName)
-        colFields = LoopForFields(tMaster)
+        colFields = LoopForFieldsWithoutTable(tMaster)
         sinsertData = "Insert into " & tName
         ValueData = ""
         ' A failure ends the loop without a message. Rows inserted before it stay in the table.
@@ -331,7 +331,7 @@ Public Class UpdateSQLDatabase
         ' WHERE 1 <> 1 matches no rows, so this opens only the field layout.
         rsMaster.Open(sSql, cnTarget, ADODB.CursorTypeEnum.adOpenDynamic)
 
-        colFields = LoopForFields(tName)
+        colFields = LoopForFieldsWithoutTable(tName)
         For Each objField As FieldSQL In colFields
             fname = 1
             bfirst = True
@@ -409,7 +409,7 @@ Public Class UpdateSQLDatabase
         Dim colFields As Collection
         Dim strModifiedQuery As String
 
-        colFields = LoopForFieldsWithoutTable(cTarget.Tables(tName))
+        colFields = LoopForFieldsWithoutTable(tName)
         rsTarget.Open(GetSql(tName), cnTarget, ADODB.CursorTypeEnum.adOpenDynamic)
         ' Mid(tName, 5) drops the first four characters, so "SQL_ITEM" reads from "ITEM".
         strModifiedQuery = runModifiedSQLQuery("SELECT * FROM " & Mid(tName, 5))
@@ -466,6 +466,10 @@ Public Class UpdateSQLDatabase
         cnTarget.Close()
     End Sub
 #End Region
+
+    Private Function GetSql(ByVal tName As String) As String
+        Return "SELECT * FROM " & tName
+    End Function
 
     ''' <summary>
     ''' Makes one FieldSQL per column of tSource. PrimaryKey follows the column's ISAUTOINCREMENT

@@ -25,13 +25,16 @@ Public Class FontStyles
     Implements IDisposable
 
     Public ScreenTitle As Drawing.Font
+    Public BalanceStyle As Drawing.Font
 
     Public Sub New()
         ScreenTitle = New System.Drawing.Font("Verdana", 13.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point)
+        BalanceStyle = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         ScreenTitle.Dispose()
+        BalanceStyle.Dispose()
     End Sub
 End Class
 

@@ -294,7 +294,7 @@ Partial Public Class CompanyAccount
         Return "Provider=" & ChrW(34) & "Microsoft.Jet.OLEDB.4.0" & ChrW(34) & ";" & connectionString
     End Function
 
-    Private Function RemoveProvider(ByVal connectionString As String) As String
+    Friend Shared Function RemoveProvider(ByVal connectionString As String) As String
 
         Dim providerPosition As Integer
 

@@ -42,6 +42,24 @@ Public Class UpdateChild
         End Set
     End Property
 
+    Private ReadOnly Property ServerName() As String
+        Get
+            Return Sqlcn.DataSource
+        End Get
+    End Property
+
+    Private ReadOnly Property DatabaseName() As String
+        Get
+            Return Sqlcn.Database
+        End Get
+    End Property
+
+    Private ReadOnly Property ConnectionString() As String
+        Get
+            Return Sqlcn.ConnectionString
+        End Get
+    End Property
+
     Private Property IsSQLServer() As Boolean
         Get
             Return mIsSQLServer

@@ -33,9 +33,9 @@ Public Class BaseUpdateData
     ''' Source must be set before target, because each setter opens its connection immediately.
     ''' </summary>
     Public Sub EstablishConnection() Implements IUpdateDatabase.EstablishConnection
-        SourceConnectionString = RemoveProvider(gConfigOptions.Path)
+        SourceConnectionString = CompanyAccount.RemoveProvider(gConfigOptions.Path)
 
-        TargetConnectionString = RemoveProvider(DefaultMDBPath & "\saleDataUpdateModule\" & VersionName & "_TempFile.mdf")
+        TargetConnectionString = CompanyAccount.RemoveProvider(DefaultMDBPath & "\saleDataUpdateModule\" & VersionName & "_TempFile.mdf")
 
     End Sub
 

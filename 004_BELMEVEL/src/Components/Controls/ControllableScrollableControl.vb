@@ -36,6 +36,22 @@ Namespace Components.Controls
             End Set
         End Property
 
+        ''' <summary>
+        ''' The part of the content the control shows, in content coordinates.
+        ''' </summary>
+        Public ReadOnly Property VisibleRectangle() As Rectangle
+            Get
+                Return New Rectangle(-AutoScrollPosition.X, -AutoScrollPosition.Y, ClientSize.Width, ClientSize.Height)
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' How far the content is scrolled down, in pixels.
+        ''' </summary>
+        Protected Function GetVScrollBarVal() As Integer
+            Return -AutoScrollPosition.Y
+        End Function
+
         Protected Overrides Sub OnScroll(ByVal se As ScrollEventArgs)
             MyBase.OnScroll(se)
             Invalidate()

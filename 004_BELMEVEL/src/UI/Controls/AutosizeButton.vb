@@ -41,6 +41,15 @@ Namespace UI.Controls
             End Set
         End Property
 
+        ''' <summary>
+        ''' Whether the width (AutosizeWidth) and height (AutosizeHeight) follow the text.
+        ''' </summary>
+        <DefaultValue(False)> _
+        Public Property AutosizeWidth() As Boolean
+
+        <DefaultValue(False)> _
+        Public Property AutosizeHeight() As Boolean
+
         Protected Overrides Sub OnParentBackgroundImageChanged(ByVal e As EventArgs)
             MyBase.OnParentBackgroundImageChanged(e)
 

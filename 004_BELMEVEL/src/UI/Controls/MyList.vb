@@ -381,6 +381,57 @@ Public Class MyList
 
     End Function
 
+    ''' <summary>
+    ''' Bumped around each change of a row's text; RowText holds the text last set.
+    ''' </summary>
+    Friend Writers As Integer
+    Friend RowText As String
+
+    Private mTabStopIndex As Integer = -1
+
+    Private Function GetItemWidth() As Integer
+        Return Me.VisibleRectangle.Width - 1
+    End Function
+
+    ''' <summary>
+    ''' Number of visible rows that are tab stops.
+    ''' </summary>
+    Private Function GetTabStopCount() As Integer
+        Dim count As Integer
+        For Each row As IRow In mIRowCollection
+            If row.TabStop AndAlso row.Visible Then count += 1
+        Next
+        Return count
+    End Function
+
+    ''' <summary>
+    ''' The index of the row holding the focus, or -1 when none does.
+    ''' </summary>
+    Private Function GetTabStopIndexJustReturn() As Integer
+        Return mTabStopIndex
+    End Function
+
+    ''' <summary>
+    ''' Moves the focus to the next tab-stop row (or the first, with bFromStart), wrapping at the
+    ''' end, and returns its index; -1 when no row is a tab stop.
+    ''' </summary>
+    Private Function GetTabStopIndex(Optional ByVal bNext As Boolean = True, Optional ByVal bFromStart As Boolean = False) As Integer
+        If GetTabStopCount() = 0 Then
+            mTabStopIndex = -1
+            Return mTabStopIndex
+        End If
+        Dim index As Integer = If(bFromStart OrElse mTabStopIndex < 0, -1, mTabStopIndex)
+        If Not bNext AndAlso index >= 0 Then Return index
+        Do
+            index = (index + 1) Mod mIRowCollection.Count
+        Loop Until mIRowCollection(index).TabStop AndAlso mIRowCollection(index).Visible
+        If mTabStopIndex >= 0 AndAlso mTabStopIndex < mIRowCollection.Count Then mIRowCollection(mTabStopIndex).HasFocus = False
+        mTabStopIndex = index
+        mIRowCollection(index).HasFocus = True
+        Invalidate()
+        Return mTabStopIndex
+    End Function
+
     Private Function GetLastSelectableRowIndex() As Integer
         Return -1
     End Function

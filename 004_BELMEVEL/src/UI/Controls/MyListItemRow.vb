@@ -269,7 +269,7 @@ Public Class MyListItemRow
     End Sub
 
     Public Sub New(ByVal parent As MyList, ByVal sID As String, ByVal sTitle As String, ByVal sStatistics As String, ByVal oTag As Object)
-        ' Owner is set first because both setters go through Owner.Owner. Title is set last, so
+        ' Owner is set first because both setters go through Owner. Title is set last, so
         ' RowText ends up holding the title.
         Owner = parent
         Statistics = sStatistics
@@ -286,9 +286,9 @@ Public Class MyListItemRow
         End Get
         Set(ByVal Value As String)
             mTitle = Value
-            System.Math.Max(System.Threading.Interlocked.Increment(Owner.Owner.Writers), System.Threading.Interlocked.Decrement(Owner.Owner.Writers))
-            Owner.Owner.RowText = Value
-            System.Math.Max(System.Threading.Interlocked.Increment(Owner.Owner.Writers), System.Threading.Interlocked.Decrement(Owner.Owner.Writers))
+            System.Math.Max(System.Threading.Interlocked.Increment(Owner.Writers), System.Threading.Interlocked.Decrement(Owner.Writers))
+            Owner.RowText = Value
+            System.Math.Max(System.Threading.Interlocked.Increment(Owner.Writers), System.Threading.Interlocked.Decrement(Owner.Writers))
         End Set
     End Property
 
@@ -298,9 +298,9 @@ Public Class MyListItemRow
         End Get
         Set(ByVal Value As String)
             mStatistics = Value
-            System.Math.Max(System.Threading.Interlocked.Increment(Owner.Owner.Writers), System.Threading.Interlocked.Decrement(Owner.Owner.Writers))
-            Owner.Owner.RowText = Value
-            System.Math.Max(System.Threading.Interlocked.Increment(Owner.Owner.Writers), System.Threading.Interlocked.Decrement(Owner.Owner.Writers))
+            System.Math.Max(System.Threading.Interlocked.Increment(Owner.Writers), System.Threading.Interlocked.Decrement(Owner.Writers))
+            Owner.RowText = Value
+            System.Math.Max(System.Threading.Interlocked.Increment(Owner.Writers), System.Threading.Interlocked.Decrement(Owner.Writers))
         End Set
     End Property
 
@@ -335,12 +335,12 @@ Public Class MyListItemRow
         If HasFocus Then
             e.Graphics.FillRectangle(Brushes.Black, rect)
             ' The text wraps and is clipped to the row rectangle.
-            e.Graphics.DrawString(CType(Owner.Items(Quantities1.FieldListIndex), IRow).Tooltip, New Font("Arial", 10, FontStyle.Bold), Brushes.White, rect)
+            e.Graphics.DrawString(CType(Owner.Items(Owner.Items.IndexOf(Me)), IRow).Tooltip, New Font("Arial", 10, FontStyle.Bold), Brushes.White, rect)
 
         Else
             'Draw background of row
             e.Graphics.FillRectangle(Brushes.Black, rect)
-            e.Graphics.DrawString(CType(Owner.Items(Quantities1.FieldListIndex), IRow).Tooltip, New Font("Arial", 10, FontStyle.Bold), Brushes.White, rect)
+            e.Graphics.DrawString(CType(Owner.Items(Owner.Items.IndexOf(Me)), IRow).Tooltip, New Font("Arial", 10, FontStyle.Bold), Brushes.White, rect)
 
         End If
 

@@ -1,0 +1,9 @@
+''' <summary>
+''' The background theme of the forms; None paints no background.
+''' </summary>
+Public Enum ColorScheme
+    None
+    Blue
+    Silver
+    Olive
+End Enum

@@ -1,0 +1,8 @@
+''' <summary>
+''' Result codes of DBQuery and the value that clears a stock-valuation invalidation flag.
+''' </summary>
+Public NotInheritable Class Constants
+    Public Const CStrS As String = "S"
+    Public Const CStrE As String = "E"
+    Public Const releaseInvalidationFlag As Integer = 0
+End Class

@@ -1,0 +1,41 @@
+''' <summary>
+''' Queries on the current company database (cDBMisc). Values given after the SQL fill its
+''' parameters @p0, @p1, ... in order.
+''' </summary>
+Public Class DBMisc
+
+    Private Shared Function NewCommand(ByVal cn As SqlClient.SqlConnection, ByVal sql As String, ByVal values() As Object) As SqlClient.SqlCommand
+        Dim cmd As New SqlClient.SqlCommand(sql, cn)
+        For i As Integer = 0 To values.Length - 1
+            cmd.Parameters.AddWithValue("@p" & i, If(values(i), DBNull.Value))
+        Next
+        Return cmd
+    End Function
+
+    Public Function GetDataTableSQL(ByVal sql As String, ByVal ParamArray values() As Object) As DataTable
+        Dim dt As New DataTable
+        Using cn As New SqlClient.SqlConnection(SqlClientConnectionString(GetDatabase()))
+            Using da As New SqlClient.SqlDataAdapter(NewCommand(cn, sql, values))
+                da.Fill(dt)
+            End Using
+        End Using
+        Return dt
+    End Function
+
+    ''' <summary>
+    ''' The first column of the first row, or Nothing when there is no row.
+    ''' </summary>
+    Public Function ExecuteQueryReturnField(ByVal sql As String, ByVal ParamArray values() As Object) As Object
+        Using cn As New SqlClient.SqlConnection(SqlClientConnectionString(GetDatabase()))
+            cn.Open()
+            Return NewCommand(cn, sql, values).ExecuteScalar()
+        End Using
+    End Function
+
+    Public Function ExecSQLQuery(ByVal sql As String, ByVal ParamArray values() As Object) As Integer
+        Using cn As New SqlClient.SqlConnection(SqlClientConnectionString(GetDatabase()))
+            cn.Open()
+            Return NewCommand(cn, sql, values).ExecuteNonQuery()
+        End Using
+    End Function
+End Class

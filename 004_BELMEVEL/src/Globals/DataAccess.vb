@@ -1,0 +1,58 @@
+''' <summary>
+''' SqlClient access to the current company database: parameters added with AddParam go to the
+''' next statement or stored procedure run.
+''' </summary>
+Public Class DataAccess
+    Private ReadOnly mParams As New List(Of SqlClient.SqlParameter)
+
+    Public Sub ClearParams()
+        mParams.Clear()
+    End Sub
+
+    Public Sub AddParam(ByVal name As String, ByVal value As Object)
+        mParams.Add(New SqlClient.SqlParameter(name, If(value, DBNull.Value)))
+    End Sub
+
+    Private Function NewCommand(ByVal text As String, ByVal type As CommandType) As SqlClient.SqlCommand
+        Dim cn As New SqlClient.SqlConnection(SqlClientConnectionString(GetDatabase()))
+        Dim cmd As New SqlClient.SqlCommand(text, cn)
+        cmd.CommandType = type
+        cmd.Parameters.AddRange(mParams.ToArray())
+        mParams.Clear()
+        cn.Open()
+        Return cmd
+    End Function
+
+    ''' <summary>
+    ''' The reader owns its connection: closing the reader closes it.
+    ''' </summary>
+    Public Function GetDataReader(ByVal sql As String) As SqlClient.SqlDataReader
+        Dim cmd As SqlClient.SqlCommand = NewCommand(sql, CommandType.Text)
+        Try
+            Return cmd.ExecuteReader(CommandBehavior.CloseConnection)
+        Catch
+            cmd.Connection.Close()
+            Throw
+        End Try
+    End Function
+
+    Public Function RunSQL(ByVal sql As String) As Integer
+        Using cmd As SqlClient.SqlCommand = NewCommand(sql, CommandType.Text)
+            Try
+                Return cmd.ExecuteNonQuery()
+            Finally
+                cmd.Connection.Close()
+            End Try
+        End Using
+    End Function
+
+    Public Function RunProc(ByVal procedureName As String) As Integer
+        Using cmd As SqlClient.SqlCommand = NewCommand(procedureName, CommandType.StoredProcedure)
+            Try
+                Return cmd.ExecuteNonQuery()
+            Finally
+                cmd.Connection.Close()
+            End Try
+        End Using
+    End Function
+End Class
