@@ -51,9 +51,9 @@ Public Class UpdateSQLDatabase
                 ' Names are joined with ',' between them, so items A, B and C are stored as
                 ' A','B','C, ready to sit inside quotes as a list.
                 If strIFC <> "" Then
-                    strIFC = strIFC & "','" & !NAME
+                    strIFC = strIFC & "','" & !NAME.Value
                 Else
-                    strIFC = !NAME
+                    strIFC = !NAME.Value
                 End If
                 .MoveNext()
             Loop
@@ -126,9 +126,9 @@ Public Class UpdateSQLDatabase
                 ' Each row is first set to 9999999 by MNUMBER and then to ID + 1 by ID, so a row
                 ' with ID 4 ends with SEQUENCE1 = 5. The second statement puts ID in unquoted, so
                 ' ID must be numeric.
-                VoucherReverseSequenceQuery = "UPDATE SQL_VOUCHERREVERSESEQUENCE SET SEQUENCE1 =  9999999   Where MNUMBER = '" & Replace(!MNUMBER & "", "'", "''") & "'"
+                VoucherReverseSequenceQuery = "UPDATE SQL_VOUCHERREVERSESEQUENCE SET SEQUENCE1 =  9999999   Where MNUMBER = '" & Replace(!MNUMBER.Value & "", "'", "''") & "'"
                 cnTarget.Execute(VoucherReverseSequenceQuery)
-                VoucherReverseSequenceQuery = "UPDATE SQL_VOUCHERREVERSESEQUENCE SET SEQUENCE1 =   " & !ID + 1 & "   Where ID = " & !ID
+                VoucherReverseSequenceQuery = "UPDATE SQL_VOUCHERREVERSESEQUENCE SET SEQUENCE1 =   " & !ID.Value + 1 & "   Where ID = " & !ID.Value
                 cnTarget.Execute(VoucherReverseSequenceQuery)
                 .MoveNext()
             Loop
@@ -378,12 +378,12 @@ Public Class UpdateSQLDatabase
         With rsPasswordChk
             .Open("SELECT * FROM SQL_USER WHERE SQL_USER.OTHERINFO Not In (Select SQL_USER.PWD From SQL_USER WHERE SQL_USER.PWD Is Not Null)", cnTarget, ADODB.CursorTypeEnum.adOpenDynamic)
             Do While Not .EOF
-                EnPassword = !OTHERINFO.ToString
-                EnusrPwdHash = Encrypt(!OTHERINFO.ToString, "US")
+                EnPassword = !OTHERINFO.Value.ToString
+                EnusrPwdHash = Encrypt(!OTHERINFO.Value.ToString, "US")
                 ' PWD gets EncryptDecrypt and USERPWDHASH gets Encrypt of the same text, both with
                 ' key "US". The match is by NAME, so every user sharing a name receives the same
                 ' values.
-                SvPasswordQry = "Update MST_USER set PWD = '" & Replace(EncryptDecrypt(EnPassword, "US"), "'", "''") & "',  USERPWDHASH = '" & Replace(EnusrPwdHash, "'", "''") & "'  WHERE MST_USER.NAME = '" & Replace(!NAME & "", "'", "''") & "'"
+                SvPasswordQry = "Update MST_USER set PWD = '" & Replace(EncryptDecrypt(EnPassword, "US"), "'", "''") & "',  USERPWDHASH = '" & Replace(EnusrPwdHash, "'", "''") & "'  WHERE MST_USER.NAME = '" & Replace(!NAME.Value & "", "'", "''") & "'"
                 cnTarget.Execute(SvPasswordQry)
                 .MoveNext()
             Loop
@@ -409,7 +409,7 @@ Public Class UpdateSQLDatabase
         Dim colFields As Collection
         Dim strModifiedQuery As String
 
-        colFields = LoopForFieldsWithoutTable(tName)
+        colFields = LoopForFieldsWithoutTable(cTarget.Tables(tName))
         rsTarget.Open(GetSql(tName), cnTarget, ADODB.CursorTypeEnum.adOpenDynamic)
         ' Mid(tName, 5) drops the first four characters, so "SQL_ITEM" reads from "ITEM".
         strModifiedQuery = runModifiedSQLQuery("SELECT * FROM " & Mid(tName, 5))
@@ -578,7 +578,7 @@ Public Class UpdateSQLDatabase
                 ' ledger is processed once. It stays in force for the rest of the method, so later
                 ' errors are passed over too.
                 On Error Resume Next
-                colLed.Add(!mnumber, CStr(!MNUMBER))
+                colLed.Add(!mnumber.Value, CStr(!MNUMBER.Value))
                 .MoveNext()
 
             Loop

@@ -226,7 +226,7 @@ Partial Public Class CompanyAccount
 
     Public Property ServiceTaxDetails() As IServiceTaxDetails Implements ICompanyAccount.ServiceTaxDetails
         Get
-            LoadServiceTaxDetails(Me)
+            Return LoadServiceTaxDetails(Me)
         End Get
         Set(ByVal Value As IServiceTaxDetails)
         End Set
@@ -354,7 +354,7 @@ Partial Public Class CompanyAccount
         If IDBCon Is Nothing Then
             ' Built only once; later changes to DatabaseConnectionString do not reach this
             ' object.
-            IDBCon = New System.Data.OleDb.OleDbConnection(Me.DatabaseConnectionString)
+            IDBCon = New System.Data.SqlClient.SqlConnection(ADODB.SqlServerSetting.ToSqlClient(Me.DatabaseConnectionString))
         End If
 
 
@@ -465,6 +465,7 @@ Partial Public Class CompanyAccount
 
 #End Region
 
+    Private window4 As CRA4
     Private mName As String
     Private mAddressOne As String
     Private mAddressTwo As String
@@ -523,9 +524,12 @@ Partial Public Class CompanyAccount
     End Property
 
     ''' <summary>
-    ''' Opens this company's database (ADODB connection) and marks the connection established.
+    ''' Makes this company the session's company (gCompany) and opens its database (ADODB
+    ''' connection); DatabaseConnectionString defaults to its data location.
     ''' </summary>
     Friend Sub OpenCompany()
+        gCompany.Database = CompanyDatabaseName(m_DatabaseLocation)
+        If DatabaseConnectionString Is Nothing Then DatabaseConnectionString = "Data Source=" & m_DatabaseLocation
         Connection()
         m_IsConnectionEstablished = True
     End Sub
@@ -638,7 +642,7 @@ InvalidActiveCompanyKey:
         Try
             result = AddMDBConnection(sDataLocation)
         Catch ex As Exception
-            If Not bSilent Then ShowErrorMessage(ex.Message)
+            If Not bSilent Then ShowErrorMessage(ex)
             Return eOpenCompanyResult.eOCR_UNKNOWN_ERROR
         End Try
         If result = eOpenCompanyResult.eOCR_OPENED Then

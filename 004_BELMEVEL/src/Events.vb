@@ -60,7 +60,7 @@ Public Class Events
             tsk = ss.OpenTask(TaskNames(lp))
             For Each dr In tsk.Row.GetChildRows("FK_Triggers_Tasks")
                 ' Exit For runs the task once, even when several of its triggers fire on login.
-                If dr.When = TaskExec.NewLogin Then
+                If dr.Type = TaskExec.NewLogin Then
                     tsk.Run()
                     Exit For
                 End If
@@ -79,7 +79,7 @@ Public Class Events
             For Each dr As DSTasks.TriggersRow In t.Row.GetChildRows("FK_Triggers_Tasks")
                 ' A backup trigger counts only on a TaskSpecial task. Backup triggers on other
                 ' task types are ignored.
-                If dr.When = TaskExec.Backup AndAlso ss.IsOfType(TaskNames(lp), TaskType.TaskSpecial) Then
+                If dr.Type = TaskExec.Backup AndAlso ss.IsOfType(TaskNames(lp), TaskType.TaskSpecial) Then
                     t.Run()
                     Exit For
                 End If

@@ -2,6 +2,10 @@ Module modEnumWind
     Private Declare Function EnumWindows Lib "user32" (ByVal lpEnumFunc As CallBack, ByVal lParam As Integer) As Integer
     Private Declare Function GetProp Lib "user32" Alias "GetPropA" (ByVal hWnd As Integer, ByVal lpString As String) As Integer
     Private Declare Function SetProp Lib "user32" Alias "SetPropA" (ByVal hWnd As Integer, ByVal lpString As String, ByVal hData As Integer) As Integer
+    Private Declare Function GetWindow Lib "user32" (ByVal hWnd As Integer, ByVal wCmd As Integer) As Integer
+    Private Declare Function GetClassName Lib "user32" Alias "GetClassNameA" (ByVal hWnd As Integer, ByVal lpClassName As String, ByVal nMaxCount As Integer) As Integer
+    Private Declare Function GetWindowThreadProcessId Lib "user32" (ByVal hWnd As Integer, ByRef lpdwProcessId As Integer) As Integer
+    Private Const GW_HWNDNEXT As Integer = 2
 
 
     Public m_hWndPrevious As Integer
@@ -69,7 +73,7 @@ Module modEnumWind
 
         ' Retrieve window class
         GetClassName(hWnd, sClass, 256)
-        sClass = Left$(sClass, InStr(sClass, Chr$(0)) - 1)
+        sClass = Left$(sClass, InStr(sClass, Chr(0)) - 1)
         ' Only windows of class "OMWindow" are treated as this application's.
         If sClass = "OMWindow" Then
             IsThisApp = True

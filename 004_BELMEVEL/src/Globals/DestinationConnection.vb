@@ -11,6 +11,15 @@ Public Class DestinationConnection
     End Property
 
     ''' <summary>
+    ''' The ADO connection string of the current company database.
+    ''' </summary>
+    Public ReadOnly Property GetConnectionString() As String
+        Get
+            Return UtilityGlobals.GetDestinationProvider() & GetDatabase() & ";"
+        End Get
+    End Property
+
+    ''' <summary>
     ''' Runs one statement on the current company database.
     ''' </summary>
     Public Sub Execute(ByVal sql As String)

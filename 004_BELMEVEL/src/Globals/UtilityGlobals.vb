@@ -21,7 +21,6 @@ Public Module UtilityGlobals
     Public time_class As New TimeClass
     Public gStartupSpashScreen As New SplashStatus
     Public Progress As New ProgressDisplay
-    Public window4 As CRA4
     Public gObjAppindexs As Appindexs
 
     ''' <summary>The company opened when none is named.</summary>

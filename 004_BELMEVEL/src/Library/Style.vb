@@ -102,6 +102,24 @@ Public Class Style
     End Function
 
     ''' <summary>
+    ''' The amount with iDecimalPlaces decimals and digit grouping (in millions: 1,234,567; else
+    ''' Indian: 12,34,567), the symbol before it (a space between with
+    ''' bSpaceBetweenAmountAndSymbol), sSuffix after it, and with bAddDrCr the sign written as
+    ''' " Dr" (positive) or " Cr" (negative) instead of a minus.
+    ''' </summary>
+    Private Shared Function FormatCurrency(ByVal Value As Object, ByVal sSymbol As String, ByVal iDecimalPlaces As Integer, ByVal sSuffix As String, ByVal bAddDrCr As Boolean, ByVal bSpaceBetweenAmountAndSymbol As Boolean, ByVal bIsMillion As Boolean) As String
+        Dim amount As Decimal = CheckNullDecimal(Value)
+        Dim nf As System.Globalization.NumberFormatInfo = CType(System.Globalization.CultureInfo.InvariantCulture.NumberFormat.Clone(), System.Globalization.NumberFormatInfo)
+        nf.NumberGroupSizes = If(bIsMillion, New Integer() {3}, New Integer() {3, 2})
+        Dim text As String = Math.Abs(amount).ToString("N" & iDecimalPlaces, nf)
+        If Not bAddDrCr AndAlso amount < 0 Then text = "-" & text
+        If sSymbol <> "" Then text = sSymbol & If(bSpaceBetweenAmountAndSymbol, " ", "") & text
+        text &= sSuffix
+        If bAddDrCr AndAlso amount <> 0 Then text &= If(amount > 0, " Dr", " Cr")
+        Return text
+    End Function
+
+    ''' <summary>
     ''' Passes every argument to FormatCurrency; two decimal places by default.
     ''' </summary>
     Public Shared Function Format(ByVal Value As Object, _

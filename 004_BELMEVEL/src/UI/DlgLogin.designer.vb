@@ -101,7 +101,6 @@ Partial Class DlgLogin
         Me.Controls.Add(Me.Label1)
         Me.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "DlgLogin"
-        Me.ShowDialog = True
         Me.ShowInTaskbar = False
         Me.StaLogo = False
         Me.Text = "Login Dialog"

@@ -37,13 +37,13 @@ Public Class GridPrintAtLocDocument
             ' / is floating-point division, so Ceiling rounds a partial page up. With 50 rows, 2
             ' header rows, 0 footer rows and MaximumPages 12, 48 / 10 = 4.8 gives 5. The divisor
             ' must stay above zero.
-            Return Math.Ceiling((MyBase.GridControlBase.CellModels("Header").RowCount() - MyBase.PrintOptions.HeaderRows) / (Me.MaximumPages() - MyBase.PrintOptions.FooterRows - MyBase.PrintOptions.HeaderRows))
+            Return Math.Ceiling((MyBase.GridControlBase.RowCount - MyBase.PrintOptions.HeaderRows) / (Me.MaximumPages() - MyBase.PrintOptions.FooterRows - MyBase.PrintOptions.HeaderRows))
         End Get
     End Property
 
 
     Public Sub New(ByVal grid As GridControlBase, ByVal printPreview As Boolean)
-        MyBase.New(Nothing, False)
+        MyBase.New(grid, printPreview)
         Me._grid = grid
 
     End Sub
@@ -95,7 +95,7 @@ Public Class GridPrintAtLocDocument
             Dim newPoint As Point = New Point(x, y)
             ' The grid must be on a form whose MdiParent is set, because that parent's title is
             ' what gets printed.
-            e.Graphics.DrawString(Me._grid.ParentForm.MdiParent.Text.Trim(), New Font("Arial", 10, FontStyle.Bold), SystemBrushes.WindowText, newPoint)
+            e.Graphics.DrawString(Me._grid.FindForm().MdiParent.Text.Trim(), New Font("Arial", 10, FontStyle.Bold), SystemBrushes.WindowText, newPoint)
 
         End If
 
@@ -122,7 +122,7 @@ Public Class GridPrintAtLocDocument
 
         If bPageNo Then
 
-            Dim pageText As String = "Page " + Me.PageNumber.ToString + " of " + Me.GridControlBase.CellModels("Header").RowCount.ToString
+            Dim pageText As String = "Page " + Me.PageNumber.ToString + " of " + Me.GridControlBase.RowCount.ToString
 
             Dim measure As SizeF = e.Graphics.MeasureString(pageText, newFont, New System.Drawing.SizeF(e.MarginBounds.Width, e.MarginBounds.Top + 2), format)
 
@@ -137,7 +137,7 @@ Public Class GridPrintAtLocDocument
         MyBase.OnBeginPrint(e)
 
         ' Raised only for a preview, once per print run, before any page is drawn.
-        If e.PrintAction = PrintAction.PrintPreview Then
+        If e.PrintAction = PrintAction.PrintToPreview Then
             RaiseEvent PreviewGenerated(Me)
         End If
 

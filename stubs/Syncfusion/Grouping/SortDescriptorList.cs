@@ -1,0 +1,9 @@
+// Stand-in for Syncfusion.Grouping.SortDescriptorList (Syncfusion Grouping, not served).
+using System.Collections.Generic;
+
+namespace Syncfusion.Grouping
+{
+    public class SortDescriptorList : List<SortColumnDescriptor>
+    {
+    }
+}
