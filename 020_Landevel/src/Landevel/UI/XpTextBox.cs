@@ -154,8 +154,9 @@ namespace Landevel.UI
 		#region Handle key down events - capture alt keys
 
 		/// <summary>
-		/// Tab and Shift+Tab are always reported as handled, so the form never moves focus from
-		/// here. The event fires only on WM_KEYDOWN, so one press gives one call.
+		/// Tab and Shift+Tab are reported as handled while a ProcessTabKey handler is attached;
+		/// otherwise the form moves the focus. The event fires only on WM_KEYDOWN, so one press
+		/// gives one call.
 		/// </summary>
 		protected override bool ProcessCmdKey(ref Message msg, Keys keyData)
 		{
@@ -165,6 +166,8 @@ namespace Landevel.UI
 			{
 				case Keys.Tab:
 				case Keys.Tab | Keys.Shift:
+					if (ProcessTabKey == null)
+						break;
 					if (msg.Msg == WM_KEYDOWN)
 					{
 						// forward is true for Tab and false for Shift+Tab.
@@ -220,6 +223,45 @@ namespace Landevel.UI
 		}
 
 		#endregion Process dialog keys
+
+		#region Settings the screens use
+
+		/// <summary>What the box holds; Numeric lets only digits, the point and minus be typed.</summary>
+		public enum TextBoxDataType { Text, Numeric }
+
+		public TextBoxDataType DataType { get; set; }
+
+		/// <summary>Whether entering the box selects its whole text.</summary>
+		public bool OnFocusSelectAll { get; set; }
+
+		public bool AdjustSelectionWhenLostFocus { get; set; }
+
+		public int MaximumLength { get; set; }
+
+		private XpUpDown prefixUpDown;
+
+		/// <summary>The navigator beside the field; it moves the focus from this field.</summary>
+		public XpUpDown PrefixUpDown
+		{
+			get { return prefixUpDown; }
+			set { prefixUpDown = value; if (value != null) value.Owner = this; }
+		}
+
+		protected override void OnEnter(EventArgs e)
+		{
+			base.OnEnter(e);
+			if (OnFocusSelectAll)
+				SelectAll();
+		}
+
+		protected override void OnKeyPress(KeyPressEventArgs e)
+		{
+			if (DataType == TextBoxDataType.Numeric && !char.IsControl(e.KeyChar) && !char.IsDigit(e.KeyChar) && e.KeyChar != '.' && e.KeyChar != '-')
+				e.Handled = true;
+			base.OnKeyPress(e);
+		}
+
+		#endregion
 
 
 	}
