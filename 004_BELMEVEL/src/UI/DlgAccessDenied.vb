@@ -5,7 +5,7 @@ Namespace UI
 Public Class DlgAccessDenied
     Inherits BELMEVEL.UI.BaseDialogs
 
-    Private Sub ButtonRequest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonRequest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonRequest.Click
         Dim sMsg As String
         sMsg = "Please contact your System Administrator, Your request will be considered by him."
         MessageBox.Show(sMsg, "Access Denied")
