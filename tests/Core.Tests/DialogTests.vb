@@ -25,4 +25,20 @@ Public Class DialogTests
             Assert.True(request.Visible)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' The base screen of the galleries opens with its image lists; its title shows on the
+    ''' title button after a space, and Title gives it back as set.
+    ''' </summary>
+    <Fact>
+    Public Sub BaseScreenOpensAndShowsItsTitle()
+        Using screen As New BaseScreen
+            screen.Show()
+            screen.Title = "Masters"
+
+            Dim titleButton = CType(GetType(BaseScreen).GetProperty("ButtonTitle", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(screen, Nothing), System.Windows.Forms.Control)
+            Assert.Equal(" Masters", titleButton.Text)
+            Assert.Equal("Masters", screen.Title)
+        End Using
+    End Sub
 End Class

@@ -263,6 +263,14 @@ Public Module UtilityGlobals
         Return result
     End Function
 
+    ''' <summary>
+    ''' What a screen does with an error it caught: logs it and shows its message.
+    ''' </summary>
+    Public Sub HandleException(ByVal ex As Exception)
+        If LogManager.Log IsNot Nothing Then LogManager.Log.Error(ex.Message, ex)
+        ShowErrorMessage(ex)
+    End Sub
+
     Public Sub LogStatus(ByVal source As String, ByVal message As String, ByVal level As Integer)
         If LogManager.Log IsNot Nothing Then LogManager.Log.Error(source & ": " & message)
     End Sub

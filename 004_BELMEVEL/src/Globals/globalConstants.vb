@@ -2,7 +2,7 @@
 ''' How connections to the database server are made: the connection string of the current
 ''' company database for a client kind and connection type, and the server password.
 ''' </summary>
-Public Module globalConstants
+Public NotInheritable Class globalConstants
 
     Public Enum DBClient
         SQLDirect
@@ -10,14 +10,14 @@ Public Module globalConstants
     End Enum
 
     ''' <summary>The library (database catalogue) the connection strings are for.</summary>
-    Public UtilityLibrary As String = "BELMEVEL"
-    Public sqlServerPassword As String = ""
+    Public Shared UtilityLibrary As String = "BELMEVEL"
+    Public Shared sqlServerPassword As String = ""
 
     ''' <summary>
     ''' The ADO connection string of the current company database, ending with ';'. The server is
     ''' the one setting ADODB.SqlServerSetting reads.
     ''' </summary>
-    Public Function getConnectionString(ByVal client As DBClient, ByVal connectionType As ENUM_CONNECTION, ByVal library As String) As String
+    Public Shared Function getConnectionString(ByVal client As DBClient, ByVal connectionType As ENUM_CONNECTION, ByVal library As String) As String
         Return GetDestinationProvider() & GetDatabase() & ";"
     End Function
-End Module
+End Class

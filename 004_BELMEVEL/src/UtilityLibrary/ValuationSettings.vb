@@ -1,4 +1,4 @@
-Namespace UtilityLibrary
+Namespace Global.UtilityLibrary
     ''' <summary>
     ''' Company-wide stock settings.
     ''' </summary>
@@ -7,10 +7,10 @@ Namespace UtilityLibrary
         ''' The valuation method the company values stock by (its ValuationMethod setting),
         ''' average cost when none is set.
         ''' </summary>
-        Public Function GetCompanyValuationMethod() As StockValuation.eValuationMethod
-            Dim value As String = gCompanyStringSettings.GetSetting(StringSettings.ValuationMethod)
-            If IsNumeric(value) Then Return CType(CInt(value), StockValuation.eValuationMethod)
-            Return StockValuation.eValuationMethod.AverageCost
+        Public Function GetCompanyValuationMethod() As BELMEVEL.StockValuation.eValuationMethod
+            Dim value As String = BELMEVEL.gCompanyStringSettings.GetSetting(BELMEVEL.StringSettings.ValuationMethod)
+            If IsNumeric(value) Then Return CType(CInt(value), BELMEVEL.StockValuation.eValuationMethod)
+            Return BELMEVEL.StockValuation.eValuationMethod.AverageCost
         End Function
     End Module
 End Namespace

@@ -1,4 +1,4 @@
-Namespace UtilityLibrary.Widgets
+Namespace Global.UtilityLibrary.Widgets
     ''' <summary>
     ''' A combo box that keeps a data value (such as a record ID) with each item, as ItemData of
     ''' the item's index.
