@@ -525,11 +525,13 @@ Partial Public Class CompanyAccount
 
     ''' <summary>
     ''' Makes this company the session's company (gCompany) and opens its database (ADODB
-    ''' connection); DatabaseConnectionString defaults to its data location.
+    ''' connection); DatabaseConnectionString defaults to its data location and
+    ''' SQLServerDatabaseConnectionString is its SqlClient connection string.
     ''' </summary>
     Friend Sub OpenCompany()
         gCompany.Database = CompanyDatabaseName(m_DatabaseLocation)
         If DatabaseConnectionString Is Nothing Then DatabaseConnectionString = "Data Source=" & m_DatabaseLocation
+        SQLServerDatabaseConnectionString = SqlClientConnectionString(m_DatabaseLocation)
         Connection()
         m_IsConnectionEstablished = True
     End Sub
