@@ -210,8 +210,11 @@
 
     End Function
 
+    ''' <summary>
+    ''' The base entity has nothing of its own to read: loading succeeds.
+    ''' </summary>
     Public Overridable Function LoadXML(ByVal nav As System.Xml.XPath.XPathNavigator, ByVal nsmgr As System.Xml.XmlNamespaceManager) As Boolean Implements IXML.LoadXML
-
+        Return True
     End Function
 
 #Region " Entity helpers "

@@ -53,7 +53,7 @@ Public Class SerialNoValidations
                             If VoucherTypeAbbr <> "mfgout" AndAlso dict.ContainsKey(StockItemName & sno.Name) Then
                                 Throw New ApplicationException("Cannot enter Duplicate Serial Nos for the same item on the same Invoice")
                             Else
-                                dict.Add(StockItemName & sno.Name, Nothing)
+                                dict(StockItemName & sno.Name) = Nothing
                             End If
                         Next
                     End If
@@ -69,7 +69,7 @@ Public Class SerialNoValidations
                     If VoucherTypeAbbr <> "mfgout" AndAlso dict.ContainsKey(StockItemName & sno.Name) Then
                         Throw New ApplicationException("Cannot enter Duplicate Serial Nos for the same item on the same Invoice")
                     Else
-                        dict.Add(StockItemName & sno.Name, Nothing)
+                        dict(StockItemName & sno.Name) = Nothing
                     End If
                 Next
             ElseIf Not Alloc.KeepNoStock AndAlso BELMEVELGlobal.IsStockItemNamed(Alloc.StockItemName) AndAlso (Alloc.SerialNos Is Nothing OrElse Alloc.SerialNos.Count = 0) Then
@@ -86,7 +86,7 @@ Public Class SerialNoValidations
                         If VoucherTypeAbbr <> "mfgout" AndAlso dict.ContainsKey(StockItemName & sno.Name) Then
                             Throw New ApplicationException("Cannot enter Duplicate Serial Nos for the same item on the same Invoice")
                         Else
-                            dict.Add(StockItemName & sno.Name, Nothing)
+                            dict(StockItemName & sno.Name) = Nothing
                         End If
                     Next
                 End If
