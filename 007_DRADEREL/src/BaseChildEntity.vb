@@ -109,7 +109,7 @@
     End Property
 
 
-    Public Property IsDelete() As Boolean
+    Public Property IsDelete() As Boolean Implements IBaseChildEntity.IsDelete
         Get
             ' The column name is built from the table name: table "Shipment" reads
             ' "Shipment_IsDelete". Reading the Current version throws for a row in the Deleted
@@ -129,7 +129,7 @@
     ''' "Order_PrimaryKey". Deleted rows pass through. Unchanged and Modified rows return True
     ''' untouched.
     ''' </summary>
-    Public Overridable Function Save(ByVal parentID As Integer) As Boolean Implements IBaseChildEntity.Save
+    Public Overridable Function Save(ByVal parentID As Integer) As Boolean
         If IsValid() Then
             Dim parentColumnName As String
             Dim mbWriteToDBSuccess As Boolean = False
@@ -181,7 +181,7 @@
     ''' Modified rows are only flagged through IsDelete for the parent's save to act on.
     ''' Detached, Unchanged and Deleted rows are left as they are.
     ''' </summary>
-    Public Function Delete() As Boolean Implements IBaseChildEntity.Delete
+    Public Function Delete() As Boolean
         'it is important NOT to accept changes at this point.
         'Accepting changes will tie the success/failure state of the Child Entity to 
         'the success/failure of the Parent's Save call.
@@ -213,7 +213,7 @@
     ''' <summary>
     ''' The base entity has nothing of its own to read: loading succeeds.
     ''' </summary>
-    Public Overridable Function LoadXML(ByVal nav As System.Xml.XPath.XPathNavigator, ByVal nsmgr As System.Xml.XmlNamespaceManager) As Boolean Implements IXML.LoadXML
+    Public Overridable Function LoadXML(ByVal nav As System.Xml.XPath.XPathNavigator, ByVal nsmgr As System.Xml.XmlNamespaceManager) As Boolean
         Return True
     End Function
 
@@ -374,5 +374,30 @@
     ''' Whether Save writes a new row (modeAdd) or updates the loaded one (modeAlter).
     ''' </summary>
     Public Property Mode() As BaseFunctions.enumMode
+
+#Region " IBaseChildEntity / IXML (019) "
+
+    Private Sub SaveUnder(ByVal ID As Integer) Implements IBaseChildEntity.Save
+        Save(ID)
+    End Sub
+
+    Private Sub DeleteEntity() Implements IBaseChildEntity.Delete
+        Delete()
+    End Sub
+
+    ''' <summary>
+    ''' Loads the entity from its XML text (the document element is the entity's element).
+    ''' </summary>
+    Public Function LoadXML(ByVal doc As String) As Boolean Implements IXML.LoadXML
+        Dim nav As System.Xml.XPath.XPathNavigator = New System.Xml.XPath.XPathDocument(New IO.StringReader(doc)).CreateNavigator()
+        nav.MoveToFirstChild()
+        Return LoadXML(nav, New System.Xml.XmlNamespaceManager(nav.NameTable))
+    End Function
+
+    Public Function GetXElement() As System.Xml.Linq.XElement Implements IXML.GetXElement
+        Return System.Xml.Linq.XElement.Parse(GetXML())
+    End Function
+
+#End Region
 
 End Class

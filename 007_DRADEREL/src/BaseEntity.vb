@@ -27,7 +27,7 @@
         MyBase.New()
     End Sub
 
-    Public Overridable Property ErrorMessages() As System.Collections.ArrayList
+    Public Overridable Property ErrorMessages() As System.Collections.ArrayList Implements IBaseEntity.ErrorMessages
         Get
             Return mErrorMessages
         End Get
@@ -75,5 +75,55 @@
 
     Public Sub Dispose() Implements System.IDisposable.Dispose
     End Sub
+
+#Region " IBaseEntity (019) "
+
+    ''' <summary>
+    ''' The key as an Integer (PrimaryKey holds the row's key column).
+    ''' </summary>
+    Private ReadOnly Property IntegerPrimaryKey() As Integer Implements IBaseEntity.PrimaryKey
+        Get
+            Return CInt(PrimaryKey)
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Set while the entity is being saved.
+    ''' </summary>
+    Public Property IsSaving() As Boolean Implements IBaseEntity.IsSaving
+
+    Public Overridable Property Name() As String Implements IBaseEntity.Name
+
+    ''' <summary>
+    ''' The key another installation knows this entity by (the row's GUID).
+    ''' </summary>
+    Public ReadOnly Property RemoteID() As String Implements IBaseEntity.RemoteID
+        Get
+            Return GUID
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The entity as a master entity, or Nothing for a child entity.
+    ''' </summary>
+    Public ReadOnly Property MasterInterface() As IBaseMasterEntity Implements IBaseEntity.MasterInterface
+        Get
+            Return TryCast(Me, IBaseMasterEntity)
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' A user-defined field: the row's column of that name.
+    ''' </summary>
+    Default Public Property UDF(ByVal name As String) As Object Implements IBaseEntity.UDF
+        Get
+            Return dr(name)
+        End Get
+        Set(ByVal value As Object)
+            dr(name) = value
+        End Set
+    End Property
+
+#End Region
 
 End Class

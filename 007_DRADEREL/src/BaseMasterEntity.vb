@@ -46,7 +46,7 @@
     ''' Writes one element per column: column "Name" with value "A" gives
     ''' "&lt;Name&gt;A&lt;/Name&gt;". Values are written as is, without XML escaping.
     ''' </summary>
-    Public Function GetXML() As String Implements IXML.GetXML
+    Public Overridable Function GetXML() As String Implements IXML.GetXML
 
         Dim sb As New System.Text.StringBuilder
 
@@ -73,7 +73,7 @@
     ''' XMLDocument where this XPathNavigator was created from.</param>
     ''' <returns>True if the data was loaded successfully, false if not</returns>
     ''' <remarks></remarks>
-    Public Function LoadXML(ByVal nav As System.Xml.XPath.XPathNavigator, ByVal nsmgr As System.Xml.XmlNamespaceManager) As Boolean Implements IXML.LoadXML
+    Public Overridable Function LoadXML(ByVal nav As System.Xml.XPath.XPathNavigator, ByVal nsmgr As System.Xml.XmlNamespaceManager) As Boolean
 
 
     End Function
@@ -87,5 +87,37 @@
     Public Overrides Function Equals(ByVal obj As Object) As Boolean Implements IBaseMasterEntity.Equals
 
     End Function
+
+#Region " IBaseMasterEntity / IXML (019) "
+
+    ''' <summary>
+    ''' Checks the entity before it is saved.
+    ''' </summary>
+    Public MustOverride Function IsValid() As Boolean Implements IBaseMasterEntity.IsValid
+
+    ''' <summary>
+    ''' Writes the entity to the company database.
+    ''' </summary>
+    Public MustOverride Sub Save() Implements IBaseMasterEntity.Save
+
+    ''' <summary>
+    ''' Removes the entity from the company database.
+    ''' </summary>
+    Public MustOverride Sub Delete() Implements IBaseMasterEntity.Delete
+
+    ''' <summary>
+    ''' Loads the entity from its XML text (the document element is the entity's element).
+    ''' </summary>
+    Public Function LoadXML(ByVal doc As String) As Boolean Implements IXML.LoadXML
+        Dim nav As System.Xml.XPath.XPathNavigator = New System.Xml.XPath.XPathDocument(New IO.StringReader(doc)).CreateNavigator()
+        nav.MoveToFirstChild()
+        Return LoadXML(nav, New System.Xml.XmlNamespaceManager(nav.NameTable))
+    End Function
+
+    Public Function GetXElement() As System.Xml.Linq.XElement Implements IXML.GetXElement
+        Return System.Xml.Linq.XElement.Parse(GetXML())
+    End Function
+
+#End Region
 
 End Class

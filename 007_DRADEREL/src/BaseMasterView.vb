@@ -51,7 +51,7 @@
         End Get
     End Property
 
-    Public Overridable Property EnableLogicForRefreshIfMarkedOutOfDate() As Boolean
+    Public Overridable Property EnableLogicForRefreshIfMarkedOutOfDate() As Boolean Implements IBaseMasterView.EnableLogicForRefreshIfMarkedOutOfDate
         Get
             Return bEnableLogicForRefreshIfMarkedOutOfDate
         End Get
@@ -93,5 +93,25 @@
     Public Sub RefreshIfMarkedOutOfDate() Implements IBaseMasterView.RefreshIfMarkedOutOfDate
 
     End Sub
+
+#Region " IBaseMasterView (019) "
+
+    ''' <summary>
+    ''' The row whose GUID column holds remoteID, or Nothing.
+    ''' </summary>
+    Public Function GetDataRowByRemoteID(ByVal remoteID As String) As DataRow Implements IBaseMasterView.GetDataRowByRemoteID
+        For Each row As DataRow In DataTable.Rows
+            If row.RowState <> DataRowState.Deleted AndAlso Convert.ToString(row(GUIDFieldName)) = remoteID Then Return row
+        Next
+        Return Nothing
+    End Function
+
+    Public Function GetByRemoteID(ByVal remoteID As String) As IBaseEntity Implements IBaseMasterView.GetByRemoteID
+        Dim row As DataRow = GetDataRowByRemoteID(remoteID)
+        If row Is Nothing Then Return Nothing
+        Return GetByDataRow(row)
+    End Function
+
+#End Region
 
 End Class

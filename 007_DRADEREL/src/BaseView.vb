@@ -61,7 +61,7 @@
 
 
 #Region " Properties "
-    Protected Friend Overridable Property DataTable() As DataTable
+    Protected Friend Overridable Property DataTable() As DataTable Implements IBaseView.DataTable
         Get
             Return m_dataTable
         End Get
@@ -74,7 +74,7 @@
     ''' Returns Nothing rather than throwing when no table is set. DefaultView is shared, so a
     ''' sort or filter set on it affects every user of this view.
     ''' </summary>
-    Public Overridable ReadOnly Property DataView() As DataView
+    Public Overridable ReadOnly Property DataView() As DataView Implements IBaseView.DataView
         Get
             If m_dataTable Is Nothing Then
                 Return Nothing
@@ -83,7 +83,7 @@
         End Get
     End Property
 
-    Public Property IsLoaded() As Boolean
+    Public Property IsLoaded() As Boolean Implements IBaseView.IsLoaded
         Get
             Return m_isLoaded
         End Get
@@ -92,7 +92,7 @@
         End Set
     End Property
 
-    Public Property IsPartialyLoaded() As Boolean
+    Public Property IsPartialyLoaded() As Boolean Implements IBaseView.IsPartialyLoaded
         Get
             Return m_isPartialyLoaded
         End Get
@@ -101,7 +101,7 @@
         End Set
     End Property
 
-    Public Property PrimaryKeyFieldName() As String
+    Public Property PrimaryKeyFieldName() As String Implements IBaseView.PrimaryKeyFieldName
         Get
             Return Me.mPrimaryKeyFieldName
         End Get
@@ -110,7 +110,7 @@
         End Set
     End Property
 
-    Public Property TableName() As String
+    Public Property TableName() As String Implements IBaseView.TableName
         Get
             Return Me.mTableName
         End Get
@@ -124,7 +124,7 @@
     ''' Created on first access. LookupInChildList reads the field directly, so a lookup never
     ''' creates an empty list.
     ''' </summary>
-    Public ReadOnly Property ChildList() As ArrayList
+    Public ReadOnly Property ChildList() As ArrayList Implements IBaseView.ChildList
         Get
             'if the childlist does not exist, create it.
             If arChildList Is Nothing Then arChildList = New ArrayList
@@ -135,9 +135,10 @@
 #End Region
 
 #Region "public functions"
-    Public Overridable ReadOnly Property Count() As Integer
+    Public Overridable ReadOnly Property Count() As Integer Implements IBaseView.Count
         Get
-
+            If m_dataTable Is Nothing Then Return 0
+            Return m_dataTable.Rows.Count
         End Get
     End Property
 
@@ -391,6 +392,49 @@
 
     Protected Sub AddGUIDColumn()
 
+    End Sub
+
+#End Region
+
+#Region " IBaseView (019) "
+
+    Public Function GetByPrimaryKey(Of T As IBaseEntity)(ByVal primaryKey As Integer) As T Implements IBaseView.GetByPrimaryKey
+        Return CType(GetByPrimaryKey(primaryKey), T)
+    End Function
+
+    Public Function GetEntity(Of T As IBaseEntity)(ByVal dr As DataRow) As T Implements IBaseView.GetEntity
+        Return CType(GetEntity(dr), T)
+    End Function
+
+    Public Function GetEntity(Of T As IBaseEntity)(ByVal index As Integer) As T Implements IBaseView.GetEntity
+        Return CType(GetEntity(index), T)
+    End Function
+
+    ''' <summary>
+    ''' The connection the view loads from (the company database's connection string).
+    ''' </summary>
+    Public ReadOnly Property ConnectionToken() As String Implements IBaseView.ConnectionToken
+        Get
+            Return TPLUSPLUS.DB.ConnectionString
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Empties the view's table.
+    ''' </summary>
+    Public Sub Clear() Implements IBaseView.Clear
+        If m_dataTable IsNot Nothing Then m_dataTable.Clear()
+    End Sub
+
+    Public Sub ClearChildList() Implements IBaseView.ClearChildList
+        ChildList.Clear()
+    End Sub
+
+    ''' <summary>
+    ''' Undoes the table's changes since it was loaded or last accepted.
+    ''' </summary>
+    Public Sub RejectChanges() Implements IBaseView.RejectChanges
+        If m_dataTable IsNot Nothing Then m_dataTable.RejectChanges()
     End Sub
 
 #End Region

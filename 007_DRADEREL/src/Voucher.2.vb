@@ -1735,11 +1735,11 @@ Public Class Voucher
 
 #Region "Methods"
 
-    Public Function GetXML() As String Implements IVoucher.GetXML
+    Public Overrides Function GetXML() As String Implements IVoucher.GetXML
         Return Nothing
     End Function
 
-    Public Overridable Function LoadXML(ByVal nav As System.Xml.XPath.XPathNavigator, ByVal nsmgr As System.Xml.XmlNamespaceManager) As Boolean Implements IVoucher.LoadXML
+    Public Overrides Function LoadXML(ByVal nav As System.Xml.XPath.XPathNavigator, ByVal nsmgr As System.Xml.XmlNamespaceManager) As Boolean Implements IVoucher.LoadXML
         Return False
     End Function
 
@@ -1748,12 +1748,12 @@ Public Class Voucher
     End Function
 
     'Save the Data, Basically Make Modifications in the Database
-    Public Overridable Sub Save() Implements IVoucher.Save
+    Public Overrides Sub Save() Implements IVoucher.Save
 
     End Sub
 
     <Description("")> _
-Public Overridable Sub Delete() Implements IVoucher.Delete
+Public Overrides Sub Delete() Implements IVoucher.Delete
 
     End Sub
 
@@ -2015,7 +2015,7 @@ Public Overridable Sub Delete() Implements IVoucher.Delete
 
     End Sub
 
-    Public Overridable Function IsValid() As Boolean Implements IVoucher.IsValid
+    Public Overrides Function IsValid() As Boolean Implements IVoucher.IsValid
     End Function
 
     ''' <summary>
