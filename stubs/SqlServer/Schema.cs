@@ -1,0 +1,174 @@
+// Stand-in for Microsoft SQL Server: rewrites CREATE TABLE / ALTER TABLE / CREATE INDEX for
+// SQLite: IDENTITY columns become INTEGER PRIMARY KEY AUTOINCREMENT, text columns compare
+// without case (as SQL Server's default collation does), storage options are dropped.
+using System;
+using System.Collections.Generic;
+using System.Linq;
+
+namespace SqlServer
+{
+    public static class Schema
+    {
+        static Tok Raw(string s) { return Translator.Raw(s); }
+
+        static readonly HashSet<string> Dropped = new HashSet<string>(StringComparer.OrdinalIgnoreCase)
+        { "CLUSTERED", "NONCLUSTERED", "ROWGUIDCOL", "SPARSE", "FILESTREAM" };
+
+        static List<List<Tok>> Items(List<Tok> t, int from, int to)
+        {
+            var list = new List<List<Tok>>(); var cur = new List<Tok>(); int d = 0;
+            for (int i = from; i < to; i++)
+            {
+                if (t[i].IsOp("(")) d++; else if (t[i].IsOp(")")) d--;
+                if (d == 0 && t[i].IsOp(",")) { list.Add(cur); cur = new List<Tok>(); continue; }
+                cur.Add(t[i]);
+            }
+            if (cur.Count > 0) list.Add(cur);
+            return list;
+        }
+
+        static int Close(List<Tok> t, int open)
+        {
+            int d = 0;
+            for (int i = open; i < t.Count; i++) { if (t[i].IsOp("(")) d++; else if (t[i].IsOp(")") && --d == 0) return i; }
+            return t.Count - 1;
+        }
+
+        // Drops WITH (...) option lists, ON [PRIMARY] and the words SQLite does not know.
+        static List<Tok> Clean(List<Tok> t)
+        {
+            var o = new List<Tok>();
+            for (int i = 0; i < t.Count; i++)
+            {
+                if (Dropped.Contains(t[i].Text) && t[i].Kind == TokKind.Word) continue;
+                if (t[i].Is("NOT") && i + 2 < t.Count && t[i + 1].Is("FOR") && t[i + 2].Is("REPLICATION")) { i += 2; continue; }
+                if (t[i].Is("WITH") && i + 1 < t.Count && t[i + 1].IsOp("(")) { i = Close(t, i + 1); continue; }
+                if (t[i].Is("ON") && i + 1 < t.Count && (t[i + 1].Is("PRIMARY") || (t[i + 1].Kind == TokKind.Quoted && t[i + 1].Text.Equals("PRIMARY", StringComparison.OrdinalIgnoreCase)))) { i++; continue; }
+                if (t[i].Is("ASC") || t[i].Is("DESC")) { if (o.Count > 0 && o.Last().IsName) { } }
+                o.Add(t[i]);
+            }
+            return o;
+        }
+
+        static bool IsTextType(string type)
+        {
+            type = type.ToLowerInvariant();
+            return type.Contains("char") || type.Contains("text") || type == "sysname";
+        }
+
+        static List<Tok> Column(List<Tok> c, bool identity)
+        {
+            var o = new List<Tok> { c[0] };
+            if (c.Count == 1) return o;
+            int i = 1;
+            Tok type = c[i++];
+            var typeToks = new List<Tok> { type };
+            if (i < c.Count && c[i].IsOp("(")) { int e = Close(c, i); typeToks.AddRange(c.GetRange(i, e - i + 1)); i = e + 1; }
+            if (identity) { o.Add(Raw("INTEGER PRIMARY KEY AUTOINCREMENT")); }
+            else if (type.Is("timestamp") || type.Is("rowversion")) o.Add(Raw("BLOB"));
+            else if (type.Is("AS")) { o.Add(type); o.AddRange(c.Skip(i)); return o; }
+            else
+            {
+                o.AddRange(typeToks);
+                if (IsTextType(type.Text) && !c.Any(x => x.Is("COLLATE"))) o.Add(Raw("COLLATE NOCASE"));
+            }
+            for (; i < c.Count; i++)
+            {
+                if (c[i].Is("IDENTITY")) { if (i + 1 < c.Count && c[i + 1].IsOp("(")) i = Close(c, i + 1); continue; }
+                if (identity && c[i].Is("CONSTRAINT") && i + 3 < c.Count && c[i + 2].Is("PRIMARY")) { i += 3; continue; }
+                if (identity && c[i].Is("PRIMARY") && i + 1 < c.Count && c[i + 1].Is("KEY")) { i++; continue; }
+                o.Add(c[i]);
+            }
+            return o;
+        }
+
+        public static List<Tok> CreateTable(List<Tok> t)
+        {
+            t = Clean(t);
+            int open = t.FindIndex(x => x.IsOp("("));
+            if (open < 0) return t;
+            int close = Close(t, open);
+            var items = Items(t, open + 1, close);
+            string identity = null;
+            foreach (var it in items)
+                if (it.Count > 1 && it.Any(x => x.Is("IDENTITY")) && !it[0].Is("CONSTRAINT")) identity = it[0].Text;
+            var o = new List<Tok>();
+            o.Add(t[0]);
+            if (t[2].Kind == TokKind.Word && t[2].Text.StartsWith("#")) o.Add(Raw("TEMP"));
+            o.AddRange(t.GetRange(1, open - 1));
+            o.Add(Translator.Op("("));
+            bool first = true;
+            foreach (var it in items)
+            {
+                var item = it;
+                if (item.Count == 0) continue;
+                Tok h = item[0];
+                bool constraint = h.Is("CONSTRAINT") || h.Is("PRIMARY") || h.Is("UNIQUE") || h.Is("FOREIGN") || h.Is("CHECK") || h.Is("INDEX");
+                if (constraint)
+                {
+                    int pk = item.FindIndex(x => x.Is("PRIMARY"));
+                    if (identity != null && pk >= 0)
+                    {
+                        var cols = item.Skip(pk + 2).Where(x => x.IsName && !x.Is("ASC") && !x.Is("DESC")).ToList();
+                        if (cols.Count == 1 && cols[0].Text.Equals(identity, StringComparison.OrdinalIgnoreCase)) continue;
+                        item = item.Take(pk).Concat(new[] { Raw("UNIQUE") }).Concat(item.Skip(pk + 2)).ToList();
+                    }
+                    if (h.Is("INDEX")) continue;
+                }
+                else
+                {
+                    bool isId = identity != null && h.Text.Equals(identity, StringComparison.OrdinalIgnoreCase);
+                    item = Column(item, isId);
+                    if (!isId && identity != null)
+                    {
+                        int pk = item.FindIndex(x => x.Is("PRIMARY"));
+                        if (pk > 0 && pk + 1 < item.Count && item[pk + 1].Is("KEY")) { item.RemoveAt(pk + 1); item[pk] = Raw("UNIQUE"); }
+                    }
+                }
+                if (!first) o.Add(Translator.Op(","));
+                o.AddRange(item); first = false;
+            }
+            o.Add(Translator.Op(")"));
+            return o;
+        }
+
+        public static List<List<Tok>> AlterTable(List<Tok> t)
+        {
+            t = Clean(t);
+            var result = new List<List<Tok>>();
+            int i = 3; while (i < t.Count && t[i].IsOp(".")) i += 2;
+            var head = t.GetRange(0, i);
+            // ALTER TABLE x [WITH CHECK|NOCHECK] ADD CONSTRAINT ..., ALTER COLUMN, DROP CONSTRAINT: SQLite keeps no such things.
+            if (i < t.Count && t[i].Is("WITH")) i += 2;
+            if (i >= t.Count) return result;
+            if (t[i].Is("ADD"))
+            {
+                foreach (var item in Items(t, i + 1, t.Count))
+                {
+                    if (item.Count < 2 || item[0].Is("CONSTRAINT") || item[0].Is("PRIMARY") || item[0].Is("FOREIGN") || item[0].Is("UNIQUE") || item[0].Is("CHECK")) continue;
+                    var col = Column(item, false).Where((x, k) => true).ToList();
+                    int pk = col.FindIndex(x => x.Is("PRIMARY") || x.Is("UNIQUE")); if (pk > 0) col = col.Take(pk).ToList();
+                    var q = new List<Tok>(head); q.Add(Raw("ADD COLUMN")); q.AddRange(col);
+                    result.Add(q);
+                }
+            }
+            else if (t[i].Is("DROP") && i + 1 < t.Count && t[i + 1].Is("COLUMN"))
+            {
+                foreach (var item in Items(t, i + 2, t.Count))
+                {
+                    var q = new List<Tok>(head); q.Add(Raw("DROP COLUMN")); q.AddRange(item); result.Add(q);
+                }
+            }
+            return result;
+        }
+
+        public static List<Tok> CreateIndex(List<Tok> t)
+        {
+            t = Clean(t);
+            int open = t.FindIndex(x => x.IsOp("("));
+            if (open < 0) return t;
+            int close = Close(t, open);
+            return t.Take(close + 1).ToList();
+        }
+    }
+}

@@ -1,0 +1,715 @@
+// Stand-in for Microsoft SQL Server: one login's session. Keeps the SQLite connection of the
+// current database, the transaction count and the variables, and runs T-SQL statements,
+// stored procedures and sp_executesql, writing result sets, counts and errors as TDS tokens.
+using System;
+using System.Collections.Generic;
+using System.Globalization;
+using System.IO;
+using System.Linq;
+using System.Text;
+using Microsoft.Data.Sqlite;
+
+namespace SqlServer
+{
+    public class TSqlError : Exception
+    {
+        public int Number;
+        public TSqlError(int number, string message) : base(message) { Number = number; }
+    }
+
+    class ReturnSignal : Exception { public object Value; }
+    class LoopSignal : Exception { public bool Break; }
+
+    public class Variable { public object Value; public string Type; public bool IsText; }
+
+    public class Session : ITranslateContext
+    {
+        SqliteConnection conn;
+        string loginDatabase;
+        public string Database { get; private set; }
+        int tranCount;
+        bool nocount;
+        long rowcount;
+        int lastError;
+        Dictionary<string, Variable> vars = new Dictionary<string, Variable>(StringComparer.OrdinalIgnoreCase);
+        Dictionary<string, bool> textColumns;
+        readonly HashSet<string> attached = new HashSet<string>(StringComparer.OrdinalIgnoreCase);
+        TdsWriter w;
+        bool inProc;
+        static long nextTran;
+        byte[] tranId = new byte[8];
+        static readonly object ddlLock = new object();
+
+        public static string PathOf(string db)
+        {
+            return Path.Combine(Program.DataFolder, db.Trim().ToLowerInvariant() + ".db");
+        }
+
+        public void Open(string db)
+        {
+            if (!db.Equals("master", StringComparison.OrdinalIgnoreCase) && !File.Exists(PathOf(db)))
+                throw new TSqlError(4060, "Cannot open database \"" + db + "\" requested by the login. The login failed.");
+            loginDatabase = db;
+            Connect(db);
+        }
+
+        void Connect(string db)
+        {
+            if (conn != null) conn.Dispose();
+            conn = new SqliteConnection("Data Source=" + PathOf(db) + ";Pooling=False");
+            conn.Open();
+            conn.DefaultTimeout = 60;
+            Functions.Register(conn);
+            Exec("PRAGMA busy_timeout = 30000");
+            Exec("CREATE TABLE IF NOT EXISTS __procs (name TEXT PRIMARY KEY COLLATE NOCASE, kind TEXT, definition TEXT)");
+            Database = db; attached.Clear(); textColumns = null; tranCount = 0;
+        }
+
+        public void Close() { if (conn != null) { conn.Dispose(); conn = null; } }
+
+        public void Reset()
+        {
+            if (tranCount > 0) { try { Exec("ROLLBACK"); } catch (SqliteException) { } tranCount = 0; }
+            nocount = false; vars.Clear();
+            if (!Database.Equals(loginDatabase, StringComparison.OrdinalIgnoreCase)) Connect(loginDatabase);
+        }
+
+        void Exec(string sql)
+        {
+            using (var c = conn.CreateCommand()) { c.CommandText = sql; c.ExecuteNonQuery(); }
+        }
+
+        // ---------------- entry points from the connection ----------------
+
+        public void Batch(string text, TdsWriter writer)
+        {
+            w = writer; inProc = false;
+            bool failed = false;
+            foreach (string part in SplitGo(text))
+            {
+                vars = new Dictionary<string, Variable>(StringComparer.OrdinalIgnoreCase);
+                try { Run(new Parser(part).ParseAll()); }
+                catch (ReturnSignal) { }
+                catch (Exception ex) { Error(ex); failed = true; }
+            }
+            w.Done(0xFD, failed ? TdsWriter.DoneError : 0, 0, 0);
+        }
+
+        static IEnumerable<string> SplitGo(string text)
+        {
+            var sb = new StringBuilder();
+            foreach (var line in text.Replace("\r\n", "\n").Split('\n'))
+            {
+                if (line.Trim().Equals("GO", StringComparison.OrdinalIgnoreCase)) { yield return sb.ToString(); sb.Clear(); }
+                else sb.Append(line).Append('\n');
+            }
+            yield return sb.ToString();
+        }
+
+        void Error(Exception ex)
+        {
+            var e = ex as TSqlError; int number = 50000; string msg = ex.Message;
+            if (e != null) number = e.Number;
+            else if (ex is SqliteException)
+            {
+                if (msg.Contains("no such table: ")) { number = 208; msg = "Invalid object name '" + After(msg, "no such table: ") + "'."; }
+                else if (msg.Contains("no such column: ")) { number = 207; msg = "Invalid column name '" + After(msg, "no such column: ") + "'."; }
+                else if (msg.Contains("UNIQUE constraint failed")) { number = 2627; msg = "Violation of PRIMARY KEY constraint. Cannot insert duplicate key. (" + After(msg, "failed: ") + ")"; }
+                else if (msg.Contains("NOT NULL constraint failed")) { number = 515; msg = "Cannot insert the value NULL into column '" + After(msg, "failed: ") + "'."; }
+                else if (msg.Contains("already exists")) number = 2714;
+            }
+            else if (!(ex is TSqlError)) Console.Error.WriteLine(ex);
+            lastError = number;
+            w.Message(true, number, 16, msg, null);
+        }
+
+        static string After(string s, string what)
+        {
+            int i = s.IndexOf(what); string r = s.Substring(i + what.Length).Trim(); int q = r.IndexOf('\''); if (q >= 0) r = r.Substring(0, q);
+            return r.TrimEnd('.');
+        }
+
+        public void Rpc(string proc, List<RpcParam> ps, TdsWriter writer)
+        {
+            w = writer; inProc = true;
+            object ret = 0; bool failed = false;
+            var saved = vars;
+            try
+            {
+                if (proc == "sp_executesql")
+                {
+                    vars = new Dictionary<string, Variable>(StringComparer.OrdinalIgnoreCase);
+                    foreach (var p in ps.Skip(2)) vars[At(p.Name)] = new Variable { Value = ToStored(p.Value), IsText = p.IsText, Type = p.IsText ? "nvarchar" : null };
+                    try { Run(new Parser((string)ps[0].Value ?? "").ParseAll()); } catch (ReturnSignal r) { ret = r.Value ?? 0; }
+                    for (int i = 2; i < ps.Count; i++) if (ps[i].Output) { ps[i].Value = vars[At(ps[i].Name)].Value; }
+                }
+                else
+                {
+                    var args = ps.Select(p => new Arg { Name = string.IsNullOrEmpty(p.Name) ? null : At(p.Name), Value = ToStored(p.Value), IsText = p.IsText, Output = p.Output }).ToList();
+                    ret = CallProc(proc, args);
+                    for (int i = 0; i < ps.Count; i++) if (ps[i].Output) ps[i].Value = args[i].Value;
+                }
+            }
+            catch (Exception ex) { Error(ex); failed = true; }
+            vars = saved;
+            if (!failed)
+            {
+                w.ReturnStatus(Convert.ToInt32(ret));
+                for (int i = 0; i < ps.Count; i++)
+                {
+                    if (!ps[i].Output) continue;
+                    w.Byte(0xAC); w.UShort(i); w.BVarChar(ps[i].Name); w.Byte(1); w.Int(0); w.UShort(1);
+                    var col = ps[i].Type; if (col.Kind == ColKind.Int && col.Size == 0) col.Size = 4;
+                    w.TypeInfo(col); w.Value(col, ConvertValue(col, ps[i].Value));
+                }
+            }
+            w.Done(0xFE, failed ? TdsWriter.DoneError : 0, 0, 0);
+        }
+
+        static string At(string name) { return name.StartsWith("@") ? name : "@" + name; }
+
+        // ---------------- transactions ----------------
+
+        public void BeginTran(TdsWriter writer)
+        {
+            if (tranCount++ == 0)
+            {
+                Exec("BEGIN");
+                tranId = BitConverter.GetBytes(System.Threading.Interlocked.Increment(ref nextTran));
+                writer.EnvChangeBytes(8, tranId, new byte[0]);
+            }
+        }
+
+        public void CommitTran(TdsWriter writer)
+        {
+            if (tranCount == 0) throw new TSqlError(3902, "The COMMIT TRANSACTION request has no corresponding BEGIN TRANSACTION.");
+            if (--tranCount == 0) { Exec("COMMIT"); writer.EnvChangeBytes(9, new byte[0], tranId); }
+        }
+
+        public void RollbackTran(TdsWriter writer)
+        {
+            if (tranCount == 0) throw new TSqlError(3903, "The ROLLBACK TRANSACTION request has no corresponding BEGIN TRANSACTION.");
+            tranCount = 0; Exec("ROLLBACK"); writer.EnvChangeBytes(10, new byte[0], tranId);
+        }
+
+        // ---------------- interpreter ----------------
+
+        void Run(List<Stmt> stmts) { foreach (var s in stmts) Run(s); }
+
+        void Run(Stmt s)
+        {
+            switch (s.Kind)
+            {
+                case "block": Run(s.Body); break;
+                case "if":
+                    if (Truth(s.Tokens)) Run(s.Then); else if (s.Else != null) Run(s.Else);
+                    break;
+                case "while":
+                    for (int n = 0; n < 10000000 && Truth(s.Tokens); n++)
+                    {
+                        try { Run(s.Then); }
+                        catch (LoopSignal l) { if (l.Break) break; }
+                    }
+                    break;
+                case "try":
+                    try { Run(s.Body); }
+                    catch (Exception ex) when (ex is TSqlError || ex is SqliteException)
+                    {
+                        lastError = ex is TSqlError ? ((TSqlError)ex).Number : 50000;
+                        vars["@__error_message"] = new Variable { Value = ex.Message, IsText = true };
+                        Run(s.Catch);
+                    }
+                    break;
+                default: Simple(s); break;
+            }
+        }
+
+        bool Truth(List<Tok> cond)
+        {
+            var q = new List<Tok> { Translator.Raw("SELECT CASE WHEN") };
+            q.AddRange(cond); q.Add(Translator.Raw("THEN 1 ELSE 0 END"));
+            return Convert.ToInt64(Scalar(q)) != 0;
+        }
+
+        object Eval(List<Tok> expr)
+        {
+            var q = new List<Tok> { Translator.Raw("SELECT") }; q.AddRange(expr);
+            return Scalar(q);
+        }
+
+        object Scalar(List<Tok> query)
+        {
+            using (var cmd = Command(query))
+            using (var r = cmd.ExecuteReader())
+                return r.Read() && !r.IsDBNull(0) ? r.GetValue(0) : null;
+        }
+
+        SqliteCommand Command(List<Tok> tokens)
+        {
+            var tr = new Translator(this);
+            var toks = tr.TranslateTokens(tokens);
+            var cmd = conn.CreateCommand();
+            cmd.CommandText = tr.Serialize(toks);
+            foreach (var k in toks.Where(x => x.Kind == TokKind.Var).Select(x => x.Text).Distinct(StringComparer.OrdinalIgnoreCase))
+            {
+                Variable v;
+                if (!vars.TryGetValue(k, out v)) throw new TSqlError(137, "Must declare the scalar variable \"" + k + "\".");
+                cmd.Parameters.AddWithValue(k, v.Value ?? DBNull.Value);
+            }
+            return cmd;
+        }
+
+        void Simple(Stmt s)
+        {
+            var t = s.Tokens; Tok a = t[0]; Tok b = t.Count > 1 ? t[1] : null;
+            switch (a.Upper)
+            {
+                case "DECLARE": Declare(t); return;
+                case "SET":
+                    if (b != null && b.Kind == TokKind.Var) { SetVar(t); return; }
+                    if (b != null && b.Is("NOCOUNT")) nocount = t.Count > 2 && t[2].Is("ON");
+                    return;
+                case "PRINT": w.Message(false, 0, 0, Functions.ToText(Eval(t.GetRange(1, t.Count - 1))) ?? "", null); return;
+                case "RAISERROR":
+                case "THROW":
+                    {
+                        var args = SplitArgs(t, a.Is("THROW") ? 1 : 2, a.Is("THROW") ? t.Count : t.Count - 1);
+                        object msg = args.Count > (a.Is("THROW") ? 1 : 0) ? Eval(args[a.Is("THROW") ? 1 : 0]) : "";
+                        object sev = !a.Is("THROW") && args.Count > 1 ? Eval(args[1]) : 16L;
+                        if (Convert.ToInt64(sev) < 11) { w.Message(false, 50000, Convert.ToInt32(sev), Functions.ToText(msg), null); return; }
+                        throw new TSqlError(50000, Functions.ToText(msg));
+                    }
+                case "RETURN": throw new ReturnSignal { Value = t.Count > 1 ? Eval(t.GetRange(1, t.Count - 1)) : 0L };
+                case "BREAK": throw new LoopSignal { Break = true };
+                case "CONTINUE": throw new LoopSignal();
+                case "BEGIN": BeginTran(w); return;
+                case "COMMIT": CommitTran(w); return;
+                case "ROLLBACK": RollbackTran(w); return;
+                case "SAVE": case "GRANT": case "DENY": case "REVOKE": case "DBCC": case "CHECKPOINT": return;
+                case "USE": Use(b.Text); return;
+                case "EXEC": case "EXECUTE": ExecStatement(t); return;
+                case "TRUNCATE":
+                    { var q = new List<Tok> { Translator.Raw("DELETE FROM") }; q.AddRange(t.Skip(2)); Query(q, 0xC4); return; }
+                case "CREATE": case "ALTER": case "DROP": Ddl(s); return;
+                case "SELECT":
+                    if (b != null && IsAssignSelect(t)) { AssignSelect(t); return; }
+                    int into = IndexAtDepth0(t, "INTO");
+                    if (into > 0 && IndexAtDepth0(t, "FROM") > into)
+                    {
+                        var q = new List<Tok> { Translator.Raw("CREATE"), Translator.Raw(t[into + 1].Kind == TokKind.Word && t[into + 1].Text.StartsWith("#") ? "TEMP TABLE" : "TABLE"), t[into + 1], Translator.Raw("AS") };
+                        q.AddRange(t.Take(into)); q.AddRange(t.Skip(into + 2));
+                        Query(q, 0xC1); textColumns = null; return;
+                    }
+                    Query(t, 0xC1); return;
+                case "INSERT": Query(t, 0xC3); return;
+                case "UPDATE": Query(t, 0xC5); return;
+                case "DELETE": Query(t, 0xC4); return;
+                default: Query(t, 0); return;
+            }
+        }
+
+        static int IndexAtDepth0(List<Tok> t, string word)
+        {
+            int d = 0;
+            for (int i = 0; i < t.Count; i++)
+            {
+                if (t[i].IsOp("(")) d++; else if (t[i].IsOp(")")) d--;
+                else if (d == 0 && t[i].Is(word)) return i;
+            }
+            return -1;
+        }
+
+        static List<List<Tok>> SplitArgs(List<Tok> t, int from, int to)
+        {
+            var list = new List<List<Tok>>(); var cur = new List<Tok>(); int d = 0;
+            for (int i = from; i < to; i++)
+            {
+                if (t[i].IsOp("(")) d++; else if (t[i].IsOp(")")) d--;
+                if (d == 0 && t[i].IsOp(",")) { list.Add(cur); cur = new List<Tok>(); continue; }
+                cur.Add(t[i]);
+            }
+            if (cur.Count > 0) list.Add(cur);
+            return list;
+        }
+
+        static bool IsTextType(string type)
+        {
+            type = (type ?? "").ToLowerInvariant();
+            return type.Contains("char") || type.Contains("text") || type == "sysname" || type == "xml" || type == "uniqueidentifier";
+        }
+
+        void Declare(List<Tok> t)
+        {
+            foreach (var item in SplitArgs(t, 1, t.Count))
+            {
+                if (item.Count < 2 || item[0].Kind != TokKind.Var) continue;
+                int i = 1; if (item[i].Is("AS")) i++;
+                string type = item[i].Text.ToLowerInvariant();
+                if (type == "table" || type == "cursor") throw new TSqlError(50000, "DECLARE " + type + " is not supported by the stand-in.");
+                int eq = item.FindIndex(x => x.IsOp("="));
+                var v = new Variable { Type = type, IsText = IsTextType(type) };
+                vars[item[0].Text] = v;
+                if (eq > 0) v.Value = Coerce(Eval(item.GetRange(eq + 1, item.Count - eq - 1)), type);
+            }
+        }
+
+        void SetVar(List<Tok> t)
+        {
+            Variable v;
+            if (!vars.TryGetValue(t[1].Text, out v)) throw new TSqlError(137, "Must declare the scalar variable \"" + t[1].Text + "\".");
+            var expr = t.GetRange(3, t.Count - 3);
+            if (t[2].IsOp("+=") || t[2].IsOp("-="))
+            {
+                expr.Insert(0, t[1]); expr.Insert(1, Translator.Op(t[2].Text.Substring(0, 1))); expr.Insert(2, Translator.Op("(")); expr.Add(Translator.Op(")"));
+            }
+            v.Value = Coerce(Eval(expr), v.Type);
+        }
+
+        static bool IsAssignSelect(List<Tok> t)
+        {
+            int i = 1; if (t[i].Is("TOP")) i += 2;
+            return i + 1 < t.Count && t[i].Kind == TokKind.Var && t[i + 1].IsOp("=");
+        }
+
+        void AssignSelect(List<Tok> t)
+        {
+            int from = IndexAtDepth0(t, "FROM"); int end = from < 0 ? t.Count : from;
+            int i = 1; var q = new List<Tok> { t[0] };
+            if (t[i].Is("TOP")) { q.Add(t[1]); q.Add(t[2]); i = 3; }
+            var targets = new List<string>();
+            foreach (var item in SplitArgs(t, i, end))
+            {
+                targets.Add(item[0].Text);
+                if (q.Count > (t[1].Is("TOP") ? 3 : 1)) q.Add(Translator.Op(","));
+                q.AddRange(item.Skip(2));
+            }
+            if (from > 0) q.AddRange(t.Skip(from));
+            long n = 0;
+            using (var cmd = Command(q))
+            using (var r = cmd.ExecuteReader())
+                while (r.Read())
+                {
+                    n++;
+                    for (int k = 0; k < targets.Count; k++)
+                    {
+                        Variable v;
+                        if (!vars.TryGetValue(targets[k], out v)) throw new TSqlError(137, "Must declare the scalar variable \"" + targets[k] + "\".");
+                        v.Value = Coerce(r.IsDBNull(k) ? null : r.GetValue(k), v.Type);
+                    }
+                }
+            rowcount = n;
+        }
+
+        // Keeps a variable's value in the form its declared type is stored in.
+        static object Coerce(object v, string type)
+        {
+            if (v == null || type == null) return v;
+            type = type.ToLowerInvariant();
+            if (type.Contains("int") && !type.Contains("point")) return Functions.ConvertTo("bigint", v, -1);
+            if (type == "bit") return Functions.ConvertTo("bit", v, -1);
+            if (type.StartsWith("decimal") || type.StartsWith("numeric") || type.Contains("money") || type == "float" || type == "real") return Functions.ToDouble(v);
+            if (type.Contains("date")) return Functions.ConvertTo("datetime", v, -1);
+            if (IsTextType(type)) return Functions.ToText(v);
+            return v;
+        }
+
+        // A value from a client or a literal as it is kept in SQLite.
+        public static object ToStored(object v)
+        {
+            if (v == null || v is DBNull) return null;
+            if (v is bool) return (bool)v ? 1L : 0L;
+            if (v is DateTime) return Functions.Canonical((DateTime)v);
+            if (v is Guid) return v.ToString().ToUpperInvariant();
+            if (v is decimal || v is float) return Convert.ToDouble(v);
+            if (v is int || v is short || v is byte) return Convert.ToInt64(v);
+            return v;
+        }
+
+        void Use(string db)
+        {
+            if (!db.Equals("master", StringComparison.OrdinalIgnoreCase) && !File.Exists(PathOf(db)))
+                throw new TSqlError(911, "Database '" + db + "' does not exist. Make sure that the name is entered correctly.");
+            string old = Database; Connect(db);
+            w.EnvChange(1, db, old);
+        }
+
+        // ---------------- queries ----------------
+
+        void Query(List<Tok> t, int curCmd)
+        {
+            using (var cmd = Command(t))
+            using (var r = cmd.ExecuteReader())
+            {
+                if (r.FieldCount > 0) { rowcount = Results.Write(w, r, inProc, nocount); return; }
+                while (r.Read()) { }
+                rowcount = Math.Max(0, r.RecordsAffected);
+                w.Done(inProc ? 0xFF : 0xFD, TdsWriter.DoneMore | (nocount ? 0 : TdsWriter.DoneCount), curCmd, rowcount);
+            }
+        }
+
+        // ---------------- procedures ----------------
+
+        public class Arg { public string Name; public object Value; public bool IsText, Output; }
+
+        void ExecStatement(List<Tok> t)
+        {
+            int i = 1; string retVar = null;
+            if (t[i].IsOp("("))
+            {
+                string sql = Functions.ToText(Eval(t.GetRange(i, t.Count - i)));
+                Run(new Parser(sql ?? "").ParseAll()); return;
+            }
+            if (t[i].Kind == TokKind.Var && i + 1 < t.Count && t[i + 1].IsOp("=")) { retVar = t[i].Text; i += 2; }
+            int nameEnd = i; while (nameEnd + 1 < t.Count && t[nameEnd + 1].IsOp(".")) nameEnd += t[nameEnd + 2].IsOp(".") ? 1 : 2;
+            string name = t[nameEnd].Text;
+            var args = new List<Arg>(); var outs = new List<string>();
+            foreach (var item in SplitArgs(t, nameEnd + 1, t.Count))
+            {
+                var a = new Arg(); var expr = item;
+                if (item.Count > 2 && item[0].Kind == TokKind.Var && item[1].IsOp("=")) { a.Name = item[0].Text; expr = item.GetRange(2, item.Count - 2); }
+                if (expr.Count > 1 && (expr[expr.Count - 1].Is("OUTPUT") || expr[expr.Count - 1].Is("OUT"))) { a.Output = true; expr = expr.GetRange(0, expr.Count - 1); }
+                if (expr.Count == 1 && expr[0].Is("DEFAULT")) continue;
+                a.Value = Eval(expr);
+                a.IsText = a.Value is string;
+                if (expr.Count == 1 && expr[0].Kind == TokKind.Var && vars.ContainsKey(expr[0].Text)) a.IsText = vars[expr[0].Text].IsText;
+                args.Add(a); outs.Add(a.Output && expr.Count == 1 && expr[0].Kind == TokKind.Var ? expr[0].Text : null);
+            }
+            object ret;
+            bool wasInProc = inProc; inProc = true;
+            try
+            {
+                if (name.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase))
+                {
+                    var saved = vars;
+                    vars = new Dictionary<string, Variable>(StringComparer.OrdinalIgnoreCase);
+                    foreach (var a in args.Skip(2)) vars[a.Name] = new Variable { Value = a.Value, IsText = a.IsText };
+                    ret = 0L;
+                    try { Run(new Parser(Functions.ToText(args[0].Value)).ParseAll()); } catch (ReturnSignal r) { ret = r.Value; }
+                    foreach (var a in args.Skip(2)) a.Value = vars[a.Name].Value;
+                    vars = saved;
+                }
+                else ret = CallProc(name, args);
+            }
+            finally { inProc = wasInProc; }
+            for (int k = 0; k < args.Count; k++) if (outs[k] != null) vars[outs[k]].Value = Coerce(args[k].Value, vars[outs[k]].Type);
+            if (retVar != null) vars[retVar].Value = ret;
+        }
+
+        class ProcParam { public string Name, Type; public List<Tok> Default; public bool Output; }
+
+        object CallProc(string name, List<Arg> args)
+        {
+            int dot = name.LastIndexOf('.'); if (dot >= 0) name = name.Substring(dot + 1);
+            name = name.Trim('[', ']');
+            string def;
+            using (var c = conn.CreateCommand())
+            {
+                c.CommandText = "SELECT definition FROM __procs WHERE name = @n AND kind = 'P'"; c.Parameters.AddWithValue("@n", name);
+                def = c.ExecuteScalar() as string;
+            }
+            if (def == null) throw new TSqlError(2812, "Could not find stored procedure '" + name + "'.");
+            List<ProcParam> ps; string body;
+            ParseProc(def, out ps, out body);
+            var scope = new Dictionary<string, Variable>(StringComparer.OrdinalIgnoreCase);
+            var saved = vars;
+            vars = scope;
+            try
+            {
+                for (int i = 0; i < ps.Count; i++)
+                {
+                    var p = ps[i];
+                    Arg a = args.FirstOrDefault(x => x.Name != null && x.Name.Equals(p.Name, StringComparison.OrdinalIgnoreCase)) ?? (i < args.Count && args[i].Name == null ? args[i] : null);
+                    var v = new Variable { Type = p.Type, IsText = IsTextType(p.Type) };
+                    if (a != null) v.Value = Coerce(a.Value, p.Type);
+                    else if (p.Default != null) v.Value = Coerce(Eval(p.Default), p.Type);
+                    else throw new TSqlError(201, "Procedure or function '" + name + "' expects parameter '" + p.Name + "', which was not supplied.");
+                    scope[p.Name] = v;
+                }
+                object ret = 0L;
+                try { Run(new Parser(body).ParseAll()); }
+                catch (ReturnSignal r) { ret = r.Value ?? 0L; }
+                foreach (var a in args)
+                {
+                    var p = a.Name != null ? ps.FirstOrDefault(x => x.Name.Equals(a.Name, StringComparison.OrdinalIgnoreCase)) : (args.IndexOf(a) < ps.Count ? ps[args.IndexOf(a)] : null);
+                    if (p != null) a.Value = scope[p.Name].Value;
+                }
+                return ret;
+            }
+            finally { vars = saved; }
+        }
+
+        static void ParseProc(string def, out List<ProcParam> ps, out string body)
+        {
+            var t = Lexer.Lex(def);
+            int i = 2; while (i + 1 < t.Count && t[i + 1].IsOp(".")) i += 2;
+            i++;
+            int asAt = -1, d = 0;
+            for (int j = i; j < t.Count; j++)
+            {
+                if (t[j].IsOp("(")) d++; else if (t[j].IsOp(")")) d--;
+                else if (d == 0 && t[j].Is("AS") && !(j > 0 && t[j - 1].Kind == TokKind.Var)) { asAt = j; break; }
+            }
+            if (asAt < 0) throw new TSqlError(156, "Incorrect syntax near the keyword 'AS'.");
+            body = def.Substring(t[asAt].End);
+            ps = new List<ProcParam>();
+            int end = asAt; while (end > i && (t[end - 1].Is("RECOMPILE") || t[end - 1].Is("ENCRYPTION") || t[end - 1].Is("WITH"))) end--;
+            if (i < end && t[i].IsOp("(") && t[end - 1].IsOp(")")) { i++; end--; }
+            foreach (var item in SplitArgs(t, i, end))
+            {
+                if (item.Count < 2 || item[0].Kind != TokKind.Var) continue;
+                var p = new ProcParam { Name = item[0].Text };
+                int k = 1; if (item[k].Is("AS")) k++;
+                p.Type = item[k].Text.ToLowerInvariant();
+                int eq = item.FindIndex(x => x.IsOp("="));
+                p.Output = item.Any(x => x.Is("OUTPUT") || x.Is("OUT"));
+                if (eq > 0) p.Default = item.Skip(eq + 1).TakeWhile(x => !(x.Is("OUTPUT") || x.Is("OUT") || x.Is("READONLY"))).ToList();
+                ps.Add(p);
+            }
+        }
+
+        // ---------------- DDL ----------------
+
+        void Ddl(Stmt s)
+        {
+            var t = s.Tokens; string what = t[1].Upper;
+            bool create = t[0].Is("CREATE"), alter = t[0].Is("ALTER"), drop = t[0].Is("DROP");
+            textColumns = null;
+            if (what == "DATABASE")
+            {
+                string db = t[2].Text;
+                if (create)
+                {
+                    if (File.Exists(PathOf(db))) throw new TSqlError(1801, "Database '" + db + "' already exists. Choose a different database name.");
+                    using (var c = new SqliteConnection("Data Source=" + PathOf(db) + ";Pooling=False")) { c.Open(); using (var cmd = c.CreateCommand()) { cmd.CommandText = "CREATE TABLE IF NOT EXISTS __procs (name TEXT PRIMARY KEY COLLATE NOCASE, kind TEXT, definition TEXT)"; cmd.ExecuteNonQuery(); } }
+                }
+                else if (drop)
+                {
+                    if (db.Equals(Database, StringComparison.OrdinalIgnoreCase)) throw new TSqlError(3702, "Cannot drop database \"" + db + "\" because it is currently in use.");
+                    if (!File.Exists(PathOf(db))) throw new TSqlError(3701, "Cannot drop the database '" + db + "', because it does not exist or you do not have permission.");
+                    if (attached.Contains(db)) { Exec("DETACH DATABASE \"" + db.ToLowerInvariant() + "\""); attached.Remove(db); }
+                    File.Delete(PathOf(db));
+                }
+                return;
+            }
+            if (what == "PROC" || what == "PROCEDURE" || what == "FUNCTION" || what == "TRIGGER")
+            {
+                string kind = what == "FUNCTION" ? "F" : what == "TRIGGER" ? "T" : "P";
+                var names = new List<string>();
+                for (int i = 2; i < t.Count; i++) { if (t[i].IsOp(",") || !(t[i].IsName || t[i].IsOp("."))) break; if (t[i].IsName) names.Add(t[i].Text); if (i + 1 < t.Count && !t[i + 1].IsOp(".") && t[i].IsName && !(drop && i + 1 < t.Count && t[i + 1].IsOp(","))) break; }
+                if (drop)
+                {
+                    for (int i = 2; i < t.Count; i++)
+                    {
+                        if (!t[i].IsName || t[i].Is("IF") || t[i].Is("EXISTS") || (i + 1 < t.Count && t[i + 1].IsOp("."))) continue;
+                        using (var c = conn.CreateCommand()) { c.CommandText = "DELETE FROM __procs WHERE name = @n"; c.Parameters.AddWithValue("@n", t[i].Text); c.ExecuteNonQuery(); }
+                    }
+                    return;
+                }
+                string name = names[names.Count - 1];
+                string def = s.Source;
+                if (alter) def = "CREATE" + def.Substring(5);
+                using (var c = conn.CreateCommand())
+                {
+                    if (create)
+                    {
+                        c.CommandText = "SELECT count(*) FROM __procs WHERE name = @n"; c.Parameters.AddWithValue("@n", name);
+                        if (Convert.ToInt64(c.ExecuteScalar()) > 0) throw new TSqlError(2714, "There is already an object named '" + name + "' in the database.");
+                    }
+                    c.CommandText = "INSERT OR REPLACE INTO __procs (name, kind, definition) VALUES (@n, @k, @d)";
+                    c.Parameters.Clear(); c.Parameters.AddWithValue("@n", name); c.Parameters.AddWithValue("@k", kind); c.Parameters.AddWithValue("@d", def);
+                    c.ExecuteNonQuery();
+                }
+                return;
+            }
+            if (what == "VIEW" && alter)
+            {
+                int asAt = IndexAtDepth0(t, "AS");
+                Query(new List<Tok> { Translator.Raw("DROP VIEW IF EXISTS"), t[2] }, 0);
+                var q = new List<Tok> { Translator.Raw("CREATE") }; q.AddRange(t.Skip(1)); t = q;
+            }
+            if (what == "VIEW") { t = t.Where(x => !x.Is("SCHEMABINDING")).ToList(); int wi = t.FindIndex(x => x.Is("WITH")); if (wi > 0 && wi < IndexAtDepth0(t, "AS")) t.RemoveAt(wi); Query(t, 0); return; }
+            if (what == "TABLE" && create) { Query(Schema.CreateTable(t), 0); return; }
+            if (what == "TABLE" && alter)
+            {
+                foreach (var q in Schema.AlterTable(t)) Query(q, 0);
+                return;
+            }
+            if (create && (what == "INDEX" || what == "UNIQUE" || what == "CLUSTERED" || what == "NONCLUSTERED")) { Query(Schema.CreateIndex(t), 0); return; }
+            if (drop && what == "INDEX")
+            {
+                // DROP INDEX table.index
+                var name = t.Count > 4 && t[3].IsOp(".") ? t[4] : t[2];
+                Query(new List<Tok> { Translator.Raw("DROP INDEX IF EXISTS"), name }, 0); return;
+            }
+            Query(t, 0);
+        }
+
+        // ---------------- ITranslateContext ----------------
+
+        public bool IsTextColumn(string name)
+        {
+            if (textColumns == null)
+            {
+                var map = new Dictionary<string, bool>(StringComparer.OrdinalIgnoreCase);
+                var tables = new List<string>();
+                using (var c = conn.CreateCommand())
+                {
+                    c.CommandText = "SELECT name FROM sqlite_master WHERE type IN ('table','view') UNION ALL SELECT name FROM sqlite_temp_master WHERE type IN ('table','view')";
+                    using (var r = c.ExecuteReader()) while (r.Read()) tables.Add(r.GetString(0));
+                }
+                foreach (var tb in tables)
+                    using (var c = conn.CreateCommand())
+                    {
+                        c.CommandText = "SELECT name, type FROM pragma_table_info(@t)"; c.Parameters.AddWithValue("@t", tb);
+                        try
+                        {
+                            using (var r = c.ExecuteReader())
+                                while (r.Read())
+                                {
+                                    bool text = IsTextType(r.GetString(1)) && !r.GetString(1).ToLowerInvariant().Contains("uniqueidentifier");
+                                    bool prev;
+                                    if (string.IsNullOrEmpty(r.GetString(1))) continue;
+                                    map[r.GetString(0)] = map.TryGetValue(r.GetString(0), out prev) ? prev && text : text;
+                                }
+                        }
+                        catch (SqliteException) { }
+                    }
+                textColumns = map;
+            }
+            bool v; return textColumns.TryGetValue(name, out v) && v;
+        }
+
+        public bool IsTextVariable(string name) { Variable v; return vars.TryGetValue(name, out v) && (v.IsText || (v.Type == null && v.Value is string)); }
+
+        public void Attach(string database)
+        {
+            if (attached.Contains(database)) return;
+            if (!File.Exists(PathOf(database))) throw new TSqlError(911, "Database '" + database + "' does not exist. Make sure that the name is entered correctly.");
+            using (var c = conn.CreateCommand())
+            {
+                c.CommandText = "ATTACH DATABASE @p AS \"" + database.ToLowerInvariant() + "\""; c.Parameters.AddWithValue("@p", PathOf(database));
+                c.ExecuteNonQuery();
+            }
+            attached.Add(database);
+        }
+
+        public object SysVar(string name)
+        {
+            switch (name)
+            {
+                case "@@ROWCOUNT": return rowcount;
+                case "@@TRANCOUNT": return (long)tranCount;
+                case "@@ERROR": return (long)lastError;
+                case "@@VERSION": return "Microsoft SQL Server 2012 (stand-in over SQLite)";
+                case "@@SERVERNAME": return "SqlServer";
+                case "@@SPID": return 51L;
+                case "@@FETCH_STATUS": return -1L;
+                default: return null;
+            }
+        }
+
+        // ---------------- output params ----------------
+
+        static object ConvertValue(Column c, object v) { return Results.ConvertFor(c, v); }
+    }
+}
