@@ -114,7 +114,8 @@ namespace SqlServer
 
         static bool Continues(Tok first, Tok k, Tok prev, bool sawSet, bool sawSelect)
         {
-            if (prev.Is("ON") || prev.Is("FOR")) return true;
+            if ((prev.Is("ON") || prev.Is("FOR")) && (k.Is("DELETE") || k.Is("UPDATE") || k.Is("INSERT"))) return true;
+            if (prev.Is("FOR") && k.Is("SELECT")) return true;
             if (k.Is("SELECT"))
                 return prev.Is("UNION") || prev.Is("ALL") || prev.Is("EXCEPT") || prev.Is("INTERSECT") || prev.Is("AS")
                     || ((first.Is("INSERT") || first.Is("WITH")) && !sawSelect);

@@ -22,7 +22,7 @@ namespace SqlServer
                 string name = r.GetName(i);
                 if (name.Contains("(")) name = "";
                 cols[i] = new Column { Name = name };
-                try { decl[i] = r.GetDataTypeName(i).ToLowerInvariant(); } catch (Exception) { decl[i] = ""; }
+                try { decl[i] = r.GetDataTypeName(i).Trim().ToLowerInvariant(); } catch (Exception) { decl[i] = ""; }
             }
             var rows = new List<object[]>();
             while (r.Read())
@@ -69,7 +69,7 @@ namespace SqlServer
                 case "tinyint": c.Kind = ColKind.Int; c.Size = 1; return;
                 case "bit": case "boolean": c.Kind = ColKind.Bit; return;
                 case "float": case "double": c.Kind = ColKind.Float; c.Size = 8; return;
-                case "real": c.Kind = ColKind.Float; c.Size = values.All(v => !(v is double)) && values.Count > 0 ? 8 : 8; if (values.Count == 0 || values.All(v => v is long)) { } return;
+                case "real": c.Kind = ColKind.Float; c.Size = 4; return;
                 case "money": case "smallmoney": c.Kind = ColKind.Money; return;
                 case "decimal": case "numeric":
                     c.Kind = ColKind.Decimal; c.Precision = 38;

@@ -511,7 +511,7 @@ namespace SqlServer
             List<ProcParam> ps; string body;
             ParseProc(def, out ps, out body);
             var scope = new Dictionary<string, Variable>(StringComparer.OrdinalIgnoreCase);
-            var saved = vars;
+            var saved = vars; bool savedNocount = nocount;
             vars = scope;
             try
             {
@@ -535,7 +535,7 @@ namespace SqlServer
                 }
                 return ret;
             }
-            finally { vars = saved; }
+            finally { vars = saved; nocount = savedNocount; }
         }
 
         static void ParseProc(string def, out List<ProcParam> ps, out string body)
