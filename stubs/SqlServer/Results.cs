@@ -22,7 +22,9 @@ namespace SqlServer
                 string name = r.GetName(i);
                 if (name.Contains("(")) name = "";
                 cols[i] = new Column { Name = name };
-                try { decl[i] = r.GetDataTypeName(i).Trim().ToLowerInvariant(); } catch (Exception) { decl[i] = ""; }
+                // SQLite's own storage class names (upper case) mean "no declared type": judge by the values.
+                try { decl[i] = r.GetDataTypeName(i).Trim(); } catch (Exception) { decl[i] = ""; }
+                decl[i] = decl[i] == "INTEGER" || decl[i] == "REAL" || decl[i] == "TEXT" || decl[i] == "BLOB" ? "" : decl[i].ToLowerInvariant();
             }
             var rows = new List<object[]>();
             while (r.Read())

@@ -84,7 +84,7 @@ namespace SqlServer
                 { i += 2; continue; }
                 if (k.Is("COLLATE") && next != null) { o.Add(k); o.Add(Raw("NOCASE")); i++; continue; }
                 if (k.Kind == TokKind.Word && k.Text.StartsWith("#")) { o.Add(new Tok(TokKind.Quoted, k.Text)); continue; }
-                if (k.Kind == TokKind.Date) { o.Add(new Tok(TokKind.Str, Functions.Canonical(Functions.ParseDate(k.Text, true)))); continue; }
+                if (k.Kind == TokKind.Date) { o.Add(new Tok(TokKind.Str, Functions.Canonical(Functions.ParseDate(k.Text, false)))); continue; }
                 if (k.Kind == TokKind.Str) { o.Add(new Tok(TokKind.Str, NormalizeDateLiteral(k.Text))); continue; }
                 if (k.Kind == TokKind.SysVar)
                 {
