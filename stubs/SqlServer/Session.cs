@@ -40,6 +40,8 @@ namespace SqlServer
         byte[] tranId = new byte[8];
         static readonly object ddlLock = new object();
 
+        static readonly bool Trace = Environment.GetEnvironmentVariable("SQLSERVER_TRACE") == "1";
+
         public static string PathOf(string db)
         {
             return Path.Combine(Program.DataFolder, db.Trim().ToLowerInvariant() + ".db");
@@ -63,6 +65,48 @@ namespace SqlServer
             Exec("PRAGMA busy_timeout = 30000");
             Exec("CREATE TABLE IF NOT EXISTS __procs (name TEXT PRIMARY KEY COLLATE NOCASE, kind TEXT, definition TEXT)");
             Database = db; attached.Clear(); textColumns = null; tranCount = 0;
+            var funcs = new List<KeyValuePair<string, string>>();
+            using (var c = conn.CreateCommand())
+            {
+                c.CommandText = "SELECT name, definition FROM __procs WHERE kind = 'F'";
+                using (var r = c.ExecuteReader()) while (r.Read()) funcs.Add(new KeyValuePair<string, string>(r.GetString(0), r.GetString(1)));
+            }
+            foreach (var f in funcs) RegisterFunction(f.Key, f.Value);
+        }
+
+        // A scalar user function (CREATE FUNCTION ... RETURNS type AS BEGIN ... RETURN x END) called from SQL.
+        void RegisterFunction(string name, string def)
+        {
+            var t = Lexer.Lex(def);
+            int open = t.FindIndex(x => x.IsOp("(")); int close = open, d = 0;
+            for (int i = open; i < t.Count; i++) { if (t[i].IsOp("(")) d++; else if (t[i].IsOp(")") && --d == 0) { close = i; break; } }
+            var ps = new List<ProcParam>();
+            foreach (var item in SplitArgs(t, open + 1, close))
+            {
+                if (item.Count < 2 || item[0].Kind != TokKind.Var) continue;
+                int k = 1; if (item[k].Is("AS")) k++;
+                ps.Add(new ProcParam { Name = item[0].Text, Type = item[k].Text.ToLowerInvariant() });
+            }
+            int ret = t.FindIndex(close, x => x.Is("RETURNS"));
+            if (ret < 0 || t[ret + 1].Is("TABLE") || t[ret + 1].Kind == TokKind.Var) return;
+            string retType = t[ret + 1].Text.ToLowerInvariant();
+            int asAt = t.FindIndex(ret, x => x.Is("AS"));
+            if (asAt < 0) return;
+            string body = def.Substring(t[asAt].End);
+            var stmts = new Parser(body).ParseAll();
+            conn.CreateFunction(name, (object[] args) =>
+            {
+                var saved = vars;
+                vars = new Dictionary<string, Variable>(StringComparer.OrdinalIgnoreCase);
+                try
+                {
+                    for (int i = 0; i < ps.Count; i++)
+                        vars[ps[i].Name] = new Variable { Type = ps[i].Type, IsText = IsTextType(ps[i].Type), Value = Coerce(i < args.Length && !(args[i] is DBNull) ? args[i] : null, ps[i].Type) };
+                    try { Run(stmts); } catch (ReturnSignal r) { return Coerce(r.Value, retType); }
+                    return null;
+                }
+                finally { vars = saved; }
+            }, false);
         }
 
         public void Close() { if (conn != null) { conn.Dispose(); conn = null; } }
@@ -250,6 +294,7 @@ namespace SqlServer
             var toks = tr.TranslateTokens(tokens);
             var cmd = conn.CreateCommand();
             cmd.CommandText = tr.Serialize(toks);
+            if (Trace) Console.Error.WriteLine("[" + Database + "] " + cmd.CommandText);
             foreach (var k in toks.Where(x => x.Kind == TokKind.Var).Select(x => x.Text).Distinct(StringComparer.OrdinalIgnoreCase))
             {
                 Variable v;
@@ -619,6 +664,7 @@ namespace SqlServer
                     c.Parameters.Clear(); c.Parameters.AddWithValue("@n", name); c.Parameters.AddWithValue("@k", kind); c.Parameters.AddWithValue("@d", def);
                     c.ExecuteNonQuery();
                 }
+                if (kind == "F") RegisterFunction(name, def);
                 return;
             }
             if (what == "VIEW" && alter)

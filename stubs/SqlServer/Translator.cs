@@ -67,7 +67,8 @@ namespace SqlServer
                     (t[i + 2].IsOp(".") || (IsDbo(t[i + 2]) && i + 3 < t.Count && t[i + 3].IsOp("."))))
                 {
                     int skip = t[i + 2].IsOp(".") ? 2 : 3;
-                    if (!string.Equals(k.Text, ctx.Database, StringComparison.OrdinalIgnoreCase))
+                    bool function = i + skip + 2 < t.Count && t[i + skip + 2].IsOp("(");
+                    if (!function && !string.Equals(k.Text, ctx.Database, StringComparison.OrdinalIgnoreCase))
                     {
                         ctx.Attach(k.Text);
                         o.Add(new Tok(TokKind.Quoted, k.Text.ToLowerInvariant())); o.Add(Op("."));
