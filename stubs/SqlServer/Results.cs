@@ -13,10 +13,12 @@ namespace SqlServer
     {
         static readonly CultureInfo Inv = CultureInfo.InvariantCulture;
 
-        public static long Write(TdsWriter w, SqliteDataReader r, bool inProc, bool nocount)
+        public static long Write(TdsWriter w, SqliteDataReader r, bool inProc, bool nocount, Func<string, string, string, string> declaredType)
         {
             int n = r.FieldCount;
-            var decl = new string[n]; var cols = new Column[n];
+            var decl = new string[n]; var cols = new Column[n]; var full = new string[n];
+            System.Data.DataTable schema = null;
+            try { schema = r.GetSchemaTable(); } catch (Exception) { }
             for (int i = 0; i < n; i++)
             {
                 string name = r.GetName(i);
@@ -25,6 +27,17 @@ namespace SqlServer
                 // SQLite's own storage class names (upper case) mean "no declared type": judge by the values.
                 try { decl[i] = r.GetDataTypeName(i).Trim(); } catch (Exception) { decl[i] = ""; }
                 decl[i] = decl[i] == "INTEGER" || decl[i] == "REAL" || decl[i] == "TEXT" || decl[i] == "BLOB" ? "" : decl[i].ToLowerInvariant();
+                if (schema != null && i < schema.Rows.Count)
+                {
+                    var info = schema.Rows[i];
+                    string table = info["BaseTableName"] as string, column = info["BaseColumnName"] as string;
+                    if (!string.IsNullOrEmpty(table) && !string.IsNullOrEmpty(column))
+                    {
+                        full[i] = declaredType(info["BaseCatalogName"] as string, table, column);
+                        cols[i].Identity = info["IsAutoIncrement"] is bool && (bool)info["IsAutoIncrement"];
+                        cols[i].NotNull = info["AllowDBNull"] is bool && !(bool)info["AllowDBNull"];
+                    }
+                }
             }
             var rows = new List<object[]>();
             while (r.Read())
@@ -48,7 +61,19 @@ namespace SqlServer
                     foreach (var row in rows) row[i] = row[i] == null ? null : row[i] is DateTime ? Functions.Canonical((DateTime)row[i]) : Functions.ToText(row[i]);
                 }
                 if (cols[i].Kind == ColKind.NVarChar && cols[i].Size >= 0)
-                    cols[i].Size = rows.Any(row => row[i] != null && ((string)row[i]).Length > 4000) ? -1 : 4000;
+                {
+                    int max = rows.Select(row => row[i] == null ? 0 : ((string)row[i]).Length).DefaultIfEmpty(0).Max();
+                    int size = Size(full[i]);
+                    cols[i].Fixed = size > 0 && max <= size && (full[i].StartsWith("char") || full[i].StartsWith("nchar"));
+                    cols[i].Size = size == -1 || max > 4000 ? -1 : size > 0 && max <= size ? size : 4000;
+                    if (cols[i].Fixed) foreach (var row in rows) if (row[i] != null) row[i] = ((string)row[i]).PadRight(size);
+                }
+                if (cols[i].Kind == ColKind.Decimal && full[i] != null && full[i].Contains(","))
+                {
+                    var ps = full[i].Substring(full[i].IndexOf('(') + 1).TrimEnd(')').Split(',');
+                    byte p, sc;
+                    if (byte.TryParse(ps[0].Trim(), out p) && byte.TryParse(ps[1].Trim(), out sc) && p <= 38 && sc <= p) { cols[i].Precision = p; cols[i].Scale = sc; }
+                }
             }
             w.ColMetadata(cols);
             foreach (var row in rows) w.Row(cols, row);
@@ -93,6 +118,15 @@ namespace SqlServer
                     if (values.All(v => v is byte[])) { c.Kind = ColKind.VarBinary; c.Size = values.Any(v => ((byte[])v).Length > 8000) ? -1 : 8000; return; }
                     c.Kind = ColKind.NVarChar; c.Size = 4000; return;
             }
+        }
+
+        // n of a declared type "nvarchar(n)"; -1 for (max) and text types; 0 when not known.
+        static int Size(string full)
+        {
+            if (full == null) return 0;
+            if (full.Contains("max") || full.Contains("text")) return -1;
+            int open = full.IndexOf('('); int n;
+            return open > 0 && int.TryParse(full.Substring(open + 1).TrimEnd(')').Trim(), out n) && n <= 4000 ? n : 0;
         }
 
         static int Decimals(object v)

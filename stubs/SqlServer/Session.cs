@@ -64,7 +64,7 @@ namespace SqlServer
             Functions.Register(conn);
             Exec("PRAGMA busy_timeout = 30000");
             Exec("CREATE TABLE IF NOT EXISTS __procs (name TEXT PRIMARY KEY COLLATE NOCASE, kind TEXT, definition TEXT)");
-            Database = db; attached.Clear(); textColumns = null; tranCount = 0;
+            Database = db; attached.Clear(); textColumns = null; declared.Clear(); tranCount = 0;
             var funcs = new List<KeyValuePair<string, string>>();
             using (var c = conn.CreateCommand())
             {
@@ -343,7 +343,7 @@ namespace SqlServer
                     {
                         var q = new List<Tok> { Translator.Raw("CREATE"), Translator.Raw(t[into + 1].Kind == TokKind.Word && t[into + 1].Text.StartsWith("#") ? "TEMP TABLE" : "TABLE"), t[into + 1], Translator.Raw("AS") };
                         q.AddRange(t.Take(into)); q.AddRange(t.Skip(into + 2));
-                        Query(q, 0xC1); textColumns = null; return;
+                        Query(q, 0xC1); textColumns = null; declared.Clear(); return;
                     }
                     Query(t, 0xC1); return;
                 case "INSERT": Query(t, 0xC3); return;
@@ -485,7 +485,7 @@ namespace SqlServer
             using (var cmd = Command(t))
             using (var r = cmd.ExecuteReader())
             {
-                if (r.FieldCount > 0) { rowcount = Results.Write(w, r, inProc, nocount); return; }
+                if (r.FieldCount > 0) { rowcount = Results.Write(w, r, inProc, nocount, DeclaredType); return; }
                 while (r.Read()) { }
                 rowcount = Math.Max(0, r.RecordsAffected);
                 w.Done(inProc ? 0xFF : 0xFD, TdsWriter.DoneMore | (nocount ? 0 : TdsWriter.DoneCount), curCmd, rowcount);
@@ -618,7 +618,7 @@ namespace SqlServer
         {
             var t = s.Tokens; string what = t[1].Upper;
             bool create = t[0].Is("CREATE"), alter = t[0].Is("ALTER"), drop = t[0].Is("DROP");
-            textColumns = null;
+            textColumns = null; declared.Clear();
             if (what == "DATABASE")
             {
                 string db = t[2].Text;
@@ -688,6 +688,21 @@ namespace SqlServer
                 Query(new List<Tok> { Translator.Raw("DROP INDEX IF EXISTS"), name }, 0); return;
             }
             Query(t, 0);
+        }
+
+        readonly Dictionary<string, string> declared = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
+
+        // The full declared type ("nvarchar(50)", "decimal(18,2)") of a table column, lower case.
+        string DeclaredType(string catalog, string table, string column)
+        {
+            string key = (catalog ?? "main") + "." + table + "." + column, type;
+            if (declared.TryGetValue(key, out type)) return type;
+            using (var c = conn.CreateCommand())
+            {
+                c.CommandText = "SELECT name, type FROM pragma_table_info(@t, @s)"; c.Parameters.AddWithValue("@t", table); c.Parameters.AddWithValue("@s", catalog ?? "main");
+                using (var r = c.ExecuteReader()) while (r.Read()) declared[(catalog ?? "main") + "." + table + "." + r.GetString(0)] = r.GetString(1).ToLowerInvariant().Replace(" ", "");
+            }
+            return declared.TryGetValue(key, out type) ? type : null;
         }
 
         // ---------------- ITranslateContext ----------------

@@ -15,6 +15,7 @@ namespace SqlServer
         public ColKind Kind;
         public int Size;      // bytes for Int/Float/DateTime, chars for NVarChar (-1 = max), bytes for VarBinary (-1 = max)
         public byte Precision = 38, Scale;
+        public bool Identity, NotNull, Fixed;   // Fixed: char(n)/nchar(n), padded to Size
     }
 
     public class TdsWriter
@@ -77,7 +78,7 @@ namespace SqlServer
             Byte(0x81); UShort(cols.Count);
             foreach (var c in cols)
             {
-                Int(0); UShort(0x0001 | 0x0008);
+                Int(0); UShort(c.Identity ? 0x0011 : (c.NotNull && (c.Kind == ColKind.NVarChar || c.Kind == ColKind.VarBinary) ? 0 : 0x0001) | 0x0008);
                 TypeInfo(c);
                 BVarChar(c.Name);
             }
@@ -92,7 +93,7 @@ namespace SqlServer
                 case ColKind.Float: Byte(0x6D); Byte(c.Size); break;
                 case ColKind.Money: Byte(0x6E); Byte(8); break;
                 case ColKind.DateTime: Byte(0x6F); Byte(c.Size); break;
-                case ColKind.Decimal: Byte(0x6A); Byte(17); Byte(c.Precision); Byte(c.Scale); break;
+                case ColKind.Decimal: Byte(0x6A); Byte(DecimalLength(c.Precision)); Byte(c.Precision); Byte(c.Scale); break;
                 case ColKind.Guid: Byte(0x24); Byte(16); break;
                 case ColKind.NVarChar: Byte(0xE7); UShort(c.Size < 0 ? 0xFFFF : c.Size * 2); Bytes(Collation); break;
                 case ColKind.VarBinary: Byte(0xA5); UShort(c.Size < 0 ? 0xFFFF : c.Size); break;
@@ -151,13 +152,16 @@ namespace SqlServer
                     break;
                 case ColKind.Decimal:
                     decimal dec = Math.Round(Convert.ToDecimal(v), c.Scale, MidpointRounding.AwayFromZero);
-                    Byte(17); Byte(dec < 0 ? 0 : 1);
+                    int dl = DecimalLength(c.Precision);
+                    Byte(dl); Byte(dec < 0 ? 0 : 1);
                     var n = System.Numerics.BigInteger.Abs(new System.Numerics.BigInteger(dec * Pow10(c.Scale)));
-                    var nb = n.ToByteArray(); var b16 = new byte[16]; Array.Copy(nb, b16, Math.Min(16, nb.Length)); Bytes(b16);
+                    var nb = n.ToByteArray(); var b16 = new byte[dl - 1]; Array.Copy(nb, b16, Math.Min(dl - 1, nb.Length)); Bytes(b16);
                     break;
                 case ColKind.Guid: Byte(16); Bytes(((Guid)v).ToByteArray()); break;
             }
         }
+
+        static int DecimalLength(int precision) { return precision <= 9 ? 5 : precision <= 19 ? 9 : precision <= 28 ? 13 : 17; }
 
         static decimal Pow10(int n) { decimal r = 1; for (int i = 0; i < n; i++) r *= 10; return r; }
     }
