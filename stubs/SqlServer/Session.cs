@@ -40,6 +40,41 @@ namespace SqlServer
         byte[] tranId = new byte[8];
         static readonly object ddlLock = new object();
 
+        // The catalog views the program's scripts may ask (sysobjects, sys.*, INFORMATION_SCHEMA.*), over SQLite's own.
+        static readonly string[] CatalogViews =
+        {
+            "CREATE TEMP VIEW sysobjects AS SELECT name, rowid AS id, CASE type WHEN 'table' THEN 'U' ELSE 'V' END AS xtype, CASE type WHEN 'table' THEN 'U' ELSE 'V' END AS type, 0 AS uid, 0 AS parent_obj, 1 AS schema_id FROM main.sqlite_master WHERE type IN ('table','view') AND name NOT LIKE 'sqlite%' AND name <> '__procs' " +
+            "UNION ALL SELECT name, 1000000 + rowid, CASE kind WHEN 'F' THEN 'FN' WHEN 'T' THEN 'TR' ELSE 'P' END, CASE kind WHEN 'F' THEN 'FN' WHEN 'T' THEN 'TR' ELSE 'P' END, 0, 0, 1 FROM main.__procs",
+            "CREATE TEMP VIEW sys_objects AS SELECT name, id AS object_id, type, xtype AS type_desc, schema_id, parent_obj AS parent_object_id FROM sysobjects",
+            "CREATE TEMP VIEW sys_tables AS SELECT name, object_id, schema_id, type FROM sys_objects WHERE type = 'U'",
+            "CREATE TEMP VIEW sys_views AS SELECT name, object_id, schema_id, type FROM sys_objects WHERE type = 'V'",
+            "CREATE TEMP VIEW sys_procedures AS SELECT name, object_id, schema_id, type FROM sys_objects WHERE type = 'P'",
+            "CREATE TEMP VIEW INFORMATION_SCHEMA_TABLES AS SELECT @db AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, name AS TABLE_NAME, CASE type WHEN 'table' THEN 'BASE TABLE' ELSE 'VIEW' END AS TABLE_TYPE FROM main.sqlite_master WHERE type IN ('table','view') AND name NOT LIKE 'sqlite%' AND name <> '__procs'",
+            "CREATE TEMP VIEW INFORMATION_SCHEMA_ROUTINES AS SELECT @db AS ROUTINE_CATALOG, 'dbo' AS ROUTINE_SCHEMA, name AS ROUTINE_NAME, name AS SPECIFIC_NAME, CASE kind WHEN 'F' THEN 'FUNCTION' ELSE 'PROCEDURE' END AS ROUTINE_TYPE, definition AS ROUTINE_DEFINITION FROM main.__procs WHERE kind IN ('P','F')",
+            "CREATE TEMP VIEW INFORMATION_SCHEMA_COLUMNS AS SELECT @db AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, m.name AS TABLE_NAME, p.name AS COLUMN_NAME, p.cid + 1 AS ORDINAL_POSITION, p.dflt_value AS COLUMN_DEFAULT, " +
+            "CASE p.\"notnull\" WHEN 1 THEN 'NO' ELSE 'YES' END AS IS_NULLABLE, CASE WHEN p.type = 'INTEGER' THEN 'int' WHEN instr(p.type, '(') > 0 THEN lower(trim(substr(p.type, 1, instr(p.type, '(') - 1))) ELSE lower(p.type) END AS DATA_TYPE, " +
+            "CASE WHEN instr(p.type, '(') > 0 AND (p.type LIKE '%char%' OR p.type LIKE '%binary%') THEN CASE WHEN p.type LIKE '%max%' THEN -1 ELSE CAST(substr(p.type, instr(p.type, '(') + 1) AS INTEGER) END END AS CHARACTER_MAXIMUM_LENGTH " +
+            "FROM main.sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type IN ('table','view') AND m.name NOT LIKE 'sqlite%' AND m.name <> '__procs'",
+            "CREATE TEMP VIEW sys_columns AS SELECT c.COLUMN_NAME AS name, o.id AS object_id, c.ORDINAL_POSITION AS column_id FROM INFORMATION_SCHEMA_COLUMNS c JOIN sysobjects o ON o.name = c.TABLE_NAME",
+            "CREATE TEMP VIEW syscolumns AS SELECT name, object_id AS id, column_id AS colid FROM sys_columns",
+            "CREATE TEMP TABLE sysdatabases (name TEXT COLLATE NOCASE, dbid INTEGER, filename TEXT)",
+            "CREATE TEMP VIEW sys_databases AS SELECT name, dbid AS database_id FROM sysdatabases",
+        };
+
+        // Fills sysdatabases from the data folder before a statement that reads it.
+        public void RefreshDatabases()
+        {
+            Exec("DELETE FROM temp.sysdatabases");
+            int id = 5;
+            foreach (var f in Directory.GetFiles(Program.DataFolder, "*.db").OrderBy(x => x))
+                using (var c = conn.CreateCommand())
+                {
+                    c.CommandText = "INSERT INTO temp.sysdatabases VALUES (@n, @i, @f)";
+                    c.Parameters.AddWithValue("@n", Path.GetFileNameWithoutExtension(f)); c.Parameters.AddWithValue("@i", id++); c.Parameters.AddWithValue("@f", f);
+                    c.ExecuteNonQuery();
+                }
+        }
+
         static readonly bool Trace = Environment.GetEnvironmentVariable("SQLSERVER_TRACE") == "1";
 
         public static string PathOf(string db)
@@ -64,6 +99,7 @@ namespace SqlServer
             Functions.Register(conn);
             Exec("PRAGMA busy_timeout = 30000");
             Exec("CREATE TABLE IF NOT EXISTS __procs (name TEXT PRIMARY KEY COLLATE NOCASE, kind TEXT, definition TEXT)");
+            foreach (var view in CatalogViews) Exec(view.Replace("@db", "'" + db.Replace("'", "''") + "'"));
             Database = db; attached.Clear(); textColumns = null; declared.Clear(); tranCount = 0;
             var funcs = new List<KeyValuePair<string, string>>();
             using (var c = conn.CreateCommand())
@@ -332,6 +368,7 @@ namespace SqlServer
                 case "ROLLBACK": RollbackTran(w); return;
                 case "SAVE": case "GRANT": case "DENY": case "REVOKE": case "DBCC": case "CHECKPOINT": return;
                 case "USE": Use(b.Text); return;
+                case "BACKUP": case "RESTORE": BackupRestore(t); return;
                 case "EXEC": case "EXECUTE": ExecStatement(t); return;
                 case "TRUNCATE":
                     { var q = new List<Tok> { Translator.Raw("DELETE FROM") }; q.AddRange(t.Skip(2)); Query(q, 0xC4); return; }
@@ -612,6 +649,41 @@ namespace SqlServer
             }
         }
 
+        static string HostPath(string path) { return path.Replace('\\', '/'); }
+
+        // BACKUP DATABASE x TO DISK = 'file' / RESTORE DATABASE x FROM DISK = 'file': copies of the SQLite file.
+        void BackupRestore(List<Tok> t)
+        {
+            if (t.Count < 3 || !t[1].Is("DATABASE")) return;
+            string db = t[2].Text;
+            var file = t.FirstOrDefault(x => x.Kind == TokKind.Str);
+            if (file == null) throw new TSqlError(3201, "Cannot open backup device.");
+            string path = HostPath(file.Text);
+            if (t[0].Is("BACKUP"))
+            {
+                if (!File.Exists(PathOf(db))) throw new TSqlError(911, "Database '" + db + "' does not exist. Make sure that the name is entered correctly.");
+                if (File.Exists(path)) File.Delete(path);
+                string dir = Path.GetDirectoryName(Path.GetFullPath(path)); if (!string.IsNullOrEmpty(dir)) Directory.CreateDirectory(dir);
+                using (var c = new SqliteConnection("Data Source=" + PathOf(db) + ";Pooling=False"))
+                {
+                    c.Open();
+                    using (var cmd = c.CreateCommand()) { cmd.CommandText = "VACUUM INTO @p"; cmd.Parameters.AddWithValue("@p", Path.GetFullPath(path)); cmd.ExecuteNonQuery(); }
+                }
+                w.Message(false, 3014, 0, "BACKUP DATABASE successfully processed.", null);
+            }
+            else
+            {
+                if (db.Equals(Database, StringComparison.OrdinalIgnoreCase)) throw new TSqlError(3101, "Exclusive access could not be obtained because the database is in use.");
+                if (!File.Exists(path)) throw new TSqlError(3201, "Cannot open backup device '" + file.Text + "'. Operating system error 2(The system cannot find the file specified.).");
+                if (File.Exists(PathOf(db)) && !t.Any(x => x.Is("REPLACE"))) throw new TSqlError(3154, "The backup set holds a backup of a database other than the existing '" + db + "' database.");
+                string tmp = PathOf(db) + ".restore";
+                File.Copy(path, tmp, true);
+                if (File.Exists(PathOf(db))) File.Delete(PathOf(db));
+                File.Move(tmp, PathOf(db));
+                w.Message(false, 3014, 0, "RESTORE DATABASE successfully processed.", null);
+            }
+        }
+
         // ---------------- DDL ----------------
 
         void Ddl(Stmt s)
@@ -625,6 +697,9 @@ namespace SqlServer
                 if (create)
                 {
                     if (File.Exists(PathOf(db))) throw new TSqlError(1801, "Database '" + db + "' already exists. Choose a different database name.");
+                    // CREATE DATABASE x ON (FILENAME = 'file') ... FOR ATTACH: the file is a database this stand-in wrote (a copy of its SQLite file).
+                    var file = t.FirstOrDefault(x => x.Kind == TokKind.Str);
+                    if (t.Any(x => x.Is("ATTACH")) && file != null && File.Exists(HostPath(file.Text))) { File.Copy(HostPath(file.Text), PathOf(db)); return; }
                     using (var c = new SqliteConnection("Data Source=" + PathOf(db) + ";Pooling=False")) { c.Open(); using (var cmd = c.CreateCommand()) { cmd.CommandText = "CREATE TABLE IF NOT EXISTS __procs (name TEXT PRIMARY KEY COLLATE NOCASE, kind TEXT, definition TEXT)"; cmd.ExecuteNonQuery(); } }
                 }
                 else if (drop)

@@ -15,6 +15,7 @@ namespace SqlServer
         bool IsTextVariable(string name);
         string Database { get; }
         void Attach(string database);
+        void RefreshDatabases();
         object SysVar(string name);
     }
 
@@ -62,6 +63,15 @@ namespace SqlServer
             {
                 Tok k = t[i];
                 Tok next = i + 1 < t.Count ? t[i + 1] : null;
+                // catalog views: master..sysdatabases, sys.objects, INFORMATION_SCHEMA.TABLES
+                if (k.IsName && k.Text.Equals("master", StringComparison.OrdinalIgnoreCase) && next != null && next.IsOp(".")) { i++; if (i + 1 < t.Count && t[i + 1].IsOp(".")) i++; continue; }
+                if (k.IsName && (k.Text.Equals("sys", StringComparison.OrdinalIgnoreCase) || k.Text.Equals("INFORMATION_SCHEMA", StringComparison.OrdinalIgnoreCase)) && next != null && next.IsOp(".") && i + 2 < t.Count && t[i + 2].IsName)
+                {
+                    string view = k.Text + "_" + t[i + 2].Text;
+                    if (view.Equals("sys_databases", StringComparison.OrdinalIgnoreCase)) ctx.RefreshDatabases();
+                    o.Add(new Tok(TokKind.Quoted, view)); i += 2; continue;
+                }
+                if (k.IsName && k.Text.Equals("sysdatabases", StringComparison.OrdinalIgnoreCase)) ctx.RefreshDatabases();
                 // db..table, db.dbo.table
                 if (k.IsName && next != null && next.IsOp(".") && i + 2 < t.Count &&
                     (t[i + 2].IsOp(".") || (IsDbo(t[i + 2]) && i + 3 < t.Count && t[i + 3].IsOp("."))))
@@ -130,10 +140,10 @@ namespace SqlServer
                     }
                     if (u == "OBJECT_ID")
                     {
-                        o.Add(Raw("(SELECT min(rowid) FROM sqlite_master WHERE lower(name) = lower(replace(replace(")); i++;
+                        o.Add(Raw("(SELECT min(id) FROM sysobjects WHERE lower(name) = lower(replace(replace(replace(")); i++;
                         int d = 0, j = i + 1; for (; j < t.Count; j++) { if (t[j].IsOp("(")) d++; else if (t[j].IsOp(")") && d-- == 0) break; }
                         o.AddRange(TranslateTokens(t.GetRange(i + 1, j - i - 1)));
-                        o.Add(Raw(", 'dbo.', ''), '[', ''))))")); i = j; continue;
+                        o.Add(Raw(", 'dbo.', ''), '[', ''), ']', '')))")); i = j; continue;
                     }
                     if (u == "DB_NAME") { o.Add(new Tok(TokKind.Str, ctx.Database)); i += 2; continue; }
                     string r;
