@@ -86,6 +86,8 @@ namespace SqlServer
                     i += skip; continue;
                 }
                 if (IsDbo(k) && next != null && next.IsOp(".")) { i++; continue; }
+                // owner.function( : SQLite's functions have no owner
+                if (k.IsName && next != null && next.IsOp(".") && i + 3 < t.Count && t[i + 2].Kind == TokKind.Word && t[i + 3].IsOp("(")) { i++; continue; }
                 if (k.Is("WITH") && next != null && next.IsOp("(") && i + 2 < t.Count && Hints.Contains(t[i + 2].Text))
                 {
                     int d = 0; for (i++; i < t.Count; i++) { if (t[i].IsOp("(")) d++; else if (t[i].IsOp(")") && --d == 0) break; }
@@ -342,7 +344,10 @@ namespace SqlServer
                     case TokKind.Quoted: sb.Append('"').Append(t.Text.Replace("\"", "\"\"")).Append('"'); break;
                     case TokKind.Str: sb.Append('\'').Append(t.Text.Replace("'", "''")).Append('\''); break;
                     case TokKind.Hex: sb.Append("X'").Append(t.Text.Length % 2 == 1 ? "0" + t.Text : t.Text).Append('\''); break;
-                    default: sb.Append(t.Text); break;
+                    default:
+                        if (t.Kind == TokKind.Word && glue && !t.IsOp(".") && t.Text != "*") sb.Append('"').Append(t.Text).Append('"');
+                        else sb.Append(t.Text);
+                        break;
                 }
             }
         }
