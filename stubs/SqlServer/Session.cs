@@ -98,6 +98,7 @@ namespace SqlServer
             conn.DefaultTimeout = 60;
             Functions.Register(conn);
             Exec("PRAGMA busy_timeout = 30000");
+            Exec("PRAGMA journal_mode = WAL");
             Exec("CREATE TABLE IF NOT EXISTS __procs (name TEXT PRIMARY KEY COLLATE NOCASE, kind TEXT, definition TEXT)");
             foreach (var view in CatalogViews) Exec(view.Replace("@db", "'" + db.Replace("'", "''") + "'"));
             Database = db; attached.Clear(); textColumns = null; declared.Clear(); tranCount = 0;
@@ -678,7 +679,7 @@ namespace SqlServer
                 if (File.Exists(PathOf(db)) && !t.Any(x => x.Is("REPLACE"))) throw new TSqlError(3154, "The backup set holds a backup of a database other than the existing '" + db + "' database.");
                 string tmp = PathOf(db) + ".restore";
                 File.Copy(path, tmp, true);
-                if (File.Exists(PathOf(db))) File.Delete(PathOf(db));
+                if (File.Exists(PathOf(db))) { File.Delete(PathOf(db)); File.Delete(PathOf(db) + "-wal"); File.Delete(PathOf(db) + "-shm"); }
                 File.Move(tmp, PathOf(db));
                 w.Message(false, 3014, 0, "RESTORE DATABASE successfully processed.", null);
             }
@@ -707,7 +708,7 @@ namespace SqlServer
                     if (db.Equals(Database, StringComparison.OrdinalIgnoreCase)) throw new TSqlError(3702, "Cannot drop database \"" + db + "\" because it is currently in use.");
                     if (!File.Exists(PathOf(db))) throw new TSqlError(3701, "Cannot drop the database '" + db + "', because it does not exist or you do not have permission.");
                     if (attached.Contains(db)) { Exec("DETACH DATABASE \"" + db.ToLowerInvariant() + "\""); attached.Remove(db); }
-                    File.Delete(PathOf(db));
+                    File.Delete(PathOf(db)); File.Delete(PathOf(db) + "-wal"); File.Delete(PathOf(db) + "-shm");
                 }
                 return;
             }
