@@ -120,6 +120,7 @@ namespace SqlServer
                 return prev.Is("UNION") || prev.Is("ALL") || prev.Is("EXCEPT") || prev.Is("INTERSECT") || prev.Is("AS")
                     || ((first.Is("INSERT") || first.Is("WITH")) && !sawSelect);
             if (k.Is("SET")) return first.Is("UPDATE") && !sawSet;
+            if (k.Is("DROP") || k.Is("ALTER")) return first.Is("ALTER") && prev.IsName && !prev.Is("END");
             if (k.Is("EXEC") || k.Is("EXECUTE")) return first.Is("INSERT") && !sawSelect;
             return false;
         }

@@ -145,6 +145,14 @@ namespace SqlServer
             {
                 foreach (var item in Items(t, i + 1, t.Count))
                 {
+                    // a PRIMARY KEY or UNIQUE constraint becomes a unique index of the constraint's name
+                    int key = item.FindIndex(x => x.Is("PRIMARY") || x.Is("UNIQUE")), open = item.FindIndex(x => x.IsOp("("));
+                    if (key >= 0 && open > key && (item[0].Is("CONSTRAINT") || key == 0))
+                    {
+                        var ix = new List<Tok> { Raw("CREATE UNIQUE INDEX IF NOT EXISTS"), item[0].Is("CONSTRAINT") ? item[1] : new Tok(TokKind.Quoted, "PK_" + head[2].Text), Raw("ON") };
+                        ix.AddRange(head.Skip(2)); ix.AddRange(item.Skip(open).Take(Close(item, open) - open + 1));
+                        result.Add(ix); continue;
+                    }
                     if (item.Count < 2 || item[0].Is("CONSTRAINT") || item[0].Is("PRIMARY") || item[0].Is("FOREIGN") || item[0].Is("UNIQUE") || item[0].Is("CHECK")) continue;
                     var col = Column(item, false).Where((x, k) => true).ToList();
                     int pk = col.FindIndex(x => x.Is("PRIMARY") || x.Is("UNIQUE")); if (pk > 0) col = col.Take(pk).ToList();
@@ -152,6 +160,8 @@ namespace SqlServer
                     result.Add(q);
                 }
             }
+            else if (t[i].Is("DROP") && i + 2 < t.Count && t[i + 1].Is("CONSTRAINT"))
+                result.Add(new List<Tok> { Raw("DROP INDEX IF EXISTS"), t[i + 2] });
             else if (t[i].Is("DROP") && i + 1 < t.Count && t[i + 1].Is("COLUMN"))
             {
                 foreach (var item in Items(t, i + 2, t.Count))
