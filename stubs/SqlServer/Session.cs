@@ -164,7 +164,7 @@ namespace SqlServer
 
         public void Batch(string text, TdsWriter writer)
         {
-            w = writer; inProc = false;
+            w = writer; inProc = false; statementFailed = false; tryDepth = 0;
             bool failed = false;
             foreach (string part in SplitGo(text))
             {
@@ -173,7 +173,7 @@ namespace SqlServer
                 catch (ReturnSignal) { }
                 catch (Exception ex) { Error(ex); failed = true; }
             }
-            w.Done(0xFD, failed ? TdsWriter.DoneError : 0, 0, 0);
+            w.Done(0xFD, failed || statementFailed ? TdsWriter.DoneError : 0, 0, 0);
         }
 
         static IEnumerable<string> SplitGo(string text)
@@ -189,7 +189,16 @@ namespace SqlServer
 
         void Error(Exception ex)
         {
-            var e = ex as TSqlError; int number = 50000; string msg = ex.Message;
+            string msg; int number = Describe(ex, out msg);
+            if (!(ex is TSqlError) && !(ex is SqliteException)) Console.Error.WriteLine(ex);
+            lastError = number; lastErrorMessage = msg;
+            w.Message(true, number, 16, msg, null);
+        }
+
+        // SQL Server's number and wording for an error.
+        static int Describe(Exception ex, out string msg)
+        {
+            var e = ex as TSqlError; int number = 50000; msg = ex.Message;
             if (e != null) number = e.Number;
             else if (ex is SqliteException)
             {
@@ -199,9 +208,7 @@ namespace SqlServer
                 else if (msg.Contains("NOT NULL constraint failed")) { number = 515; msg = "Cannot insert the value NULL into column '" + After(msg, "failed: ") + "'."; }
                 else if (msg.Contains("already exists")) number = 2714;
             }
-            else if (!(ex is TSqlError)) Console.Error.WriteLine(ex);
-            lastError = number;
-            w.Message(true, number, 16, msg, null);
+            return number;
         }
 
         static string After(string s, string what)
@@ -212,7 +219,7 @@ namespace SqlServer
 
         public void Rpc(string proc, List<RpcParam> ps, TdsWriter writer)
         {
-            w = writer; inProc = true;
+            w = writer; inProc = true; statementFailed = false; tryDepth = 0;
             object ret = 0; bool failed = false;
             var saved = vars;
             try
@@ -244,7 +251,7 @@ namespace SqlServer
                     w.TypeInfo(col); w.Value(col, ConvertValue(col, ps[i].Value));
                 }
             }
-            w.Done(0xFE, failed ? TdsWriter.DoneError : 0, 0, 0);
+            w.Done(0xFE, failed || statementFailed ? TdsWriter.DoneError : 0, 0, 0);
         }
 
         static string At(string name) { return name.StartsWith("@") ? name : "@" + name; }
@@ -293,16 +300,41 @@ namespace SqlServer
                     }
                     break;
                 case "try":
-                    try { Run(s.Body); }
-                    catch (Exception ex) when (ex is TSqlError || ex is SqliteException)
                     {
-                        lastError = ex is TSqlError ? ((TSqlError)ex).Number : 50000;
-                        vars["@__error_message"] = new Variable { Value = ex.Message, IsText = true };
-                        Run(s.Catch);
+                        Exception err = null;
+                        tryDepth++;
+                        try { Run(s.Body); }
+                        catch (Exception ex) when (ex is TSqlError || ex is SqliteException) { err = ex; }
+                        finally { tryDepth--; }
+                        if (err != null)
+                        {
+                            lastError = Describe(err, out lastErrorMessage);
+                            vars["@__error_message"] = new Variable { Value = err.Message, IsText = true };
+                            Run(s.Catch);
+                        }
                     }
                     break;
-                default: Simple(s); break;
+                default:
+                    try { Simple(s); }
+                    catch (Exception ex) when (tryDepth == 0 && StatementLevel(ex))
+                    {
+                        // Like SQL Server, a constraint violation or a failed DROP ends the statement, not the batch.
+                        Error(ex); statementFailed = true;
+                    }
+                    break;
             }
+        }
+
+        int tryDepth;
+        string lastErrorMessage;
+        bool statementFailed;
+
+        static bool StatementLevel(Exception ex)
+        {
+            var e = ex as TSqlError;
+            if (e != null) return e.Number == 3701 || e.Number == 2714 || e.Number == 1801;
+            string m = ex.Message;
+            return ex is SqliteException && (m.Contains("constraint failed") || m.Contains("already exists"));
         }
 
         bool Truth(List<Tok> cond)
@@ -763,7 +795,11 @@ namespace SqlServer
                 var name = t.Count > 4 && t[3].IsOp(".") ? t[4] : t[2];
                 Query(new List<Tok> { Translator.Raw("DROP INDEX IF EXISTS"), name }, 0); return;
             }
-            Query(t, 0);
+            try { Query(t, 0); }
+            catch (SqliteException ex) when (drop && ex.Message.Contains("no such"))
+            {
+                throw new TSqlError(3701, "Cannot drop the " + what.ToLowerInvariant() + " '" + t[t.Count - 1].Text + "', because it does not exist or you do not have permission.");
+            }
         }
 
         readonly Dictionary<string, string> declared = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
@@ -837,6 +873,8 @@ namespace SqlServer
                 case "@@ROWCOUNT": return rowcount;
                 case "@@TRANCOUNT": return (long)tranCount;
                 case "@@ERROR": return (long)lastError;
+                case "ERROR_NUMBER": return (long)lastError;
+                case "ERROR_MESSAGE": return lastErrorMessage;
                 case "@@VERSION": return "Microsoft SQL Server 2012 (stand-in over SQLite)";
                 case "@@SERVERNAME": return "SqlServer";
                 case "@@SPID": return 51L;

@@ -147,6 +147,7 @@ namespace SqlServer
                         o.AddRange(TranslateTokens(t.GetRange(i + 1, j - i - 1)));
                         o.Add(Raw(", 'dbo.', ''), '[', ''), ']', '')))")); i = j; continue;
                     }
+                    if ((u == "ERROR_MESSAGE" || u == "ERROR_NUMBER") && i + 2 < t.Count && t[i + 2].IsOp(")")) { o.Add(Literal(ctx.SysVar(u))); i += 2; continue; }
                     if (u == "DB_NAME") { o.Add(new Tok(TokKind.Str, ctx.Database)); i += 2; continue; }
                     string r;
                     if (Renames.TryGetValue(k.Text, out r))
