@@ -13,7 +13,7 @@ namespace SqlServer
     {
         static readonly CultureInfo Inv = CultureInfo.InvariantCulture;
 
-        public static long Write(TdsWriter w, SqliteDataReader r, bool inProc, bool nocount, Func<string, string, string, string> declaredType)
+        public static long Write(TdsWriter w, SqliteDataReader r, bool inProc, bool nocount, Func<string, string, string, string> declaredType, string[] hints)
         {
             int n = r.FieldCount;
             var decl = new string[n]; var cols = new Column[n]; var full = new string[n];
@@ -27,6 +27,11 @@ namespace SqlServer
                 // SQLite's own storage class names (upper case) mean "no declared type": judge by the values.
                 try { decl[i] = r.GetDataTypeName(i).Trim(); } catch (Exception) { decl[i] = ""; }
                 decl[i] = decl[i] == "INTEGER" || decl[i] == "REAL" || decl[i] == "TEXT" || decl[i] == "BLOB" ? "" : decl[i].ToLowerInvariant();
+                // SUM/MIN/MAX of a money or decimal column keeps the column's type, as in SQL Server.
+                if (decl[i] == "" && hints != null && hints.Length == n && hints[i] != null)
+                {
+                    full[i] = hints[i]; decl[i] = hints[i].Split('(')[0];
+                }
                 if (schema != null && i < schema.Rows.Count)
                 {
                     var info = schema.Rows[i];

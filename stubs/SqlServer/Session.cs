@@ -555,7 +555,7 @@ namespace SqlServer
             using (var cmd = Command(t))
             using (var r = cmd.ExecuteReader())
             {
-                if (r.FieldCount > 0) { rowcount = Results.Write(w, r, inProc, nocount, DeclaredType); return; }
+                if (r.FieldCount > 0) { rowcount = Results.Write(w, r, inProc, nocount, DeclaredType, AggregateHints(t)); return; }
                 while (r.Read()) { }
                 rowcount = Math.Max(0, r.RecordsAffected);
                 w.Done(inProc ? 0xFF : 0xFD, TdsWriter.DoneMore | (nocount ? 0 : TdsWriter.DoneCount), curCmd, rowcount);
@@ -800,6 +800,61 @@ namespace SqlServer
             {
                 throw new TSqlError(3701, "Cannot drop the " + what.ToLowerInvariant() + " '" + t[t.Count - 1].Text + "', because it does not exist or you do not have permission.");
             }
+        }
+
+        static readonly HashSet<string> Aggregates = new HashSet<string>(StringComparer.OrdinalIgnoreCase) { "SUM", "MIN", "MAX" };
+
+        // For each select-list item of the form [ISNULL(]SUM|MIN|MAX([alias.]column)[, x)], the column's
+        // declared type when it is money, decimal or float; the rest null.
+        string[] AggregateHints(List<Tok> t)
+        {
+            if (t.Count < 2 || !t[0].Is("SELECT")) return null;
+            int from = IndexAtDepth0(t, "FROM"); if (from < 0) return null;
+            int i = 1; if (t[i].Is("DISTINCT") || t[i].Is("ALL")) i++;
+            if (t[i].Is("TOP")) { i += 2; if (t[i].Is("PERCENT")) i++; }
+            var items = SplitArgs(t, i, from);
+            var hints = new string[items.Count]; bool any = false;
+            for (int k = 0; k < items.Count; k++)
+            {
+                var it = items[k]; int p = 0;
+                if (it.Count > 3 && (it[0].Is("ISNULL") || it[0].Is("COALESCE")) && it[1].IsOp("(")) p = 2;
+                if (!(it.Count > p + 3 && Aggregates.Contains(it[p].Text) && it[p].Kind == TokKind.Word && it[p + 1].IsOp("("))) continue;
+                int c = p + 2; if (it[c].Is("DISTINCT")) c++;
+                string alias = null, column;
+                if (it[c].IsName && it[c + 1].IsOp(")")) column = it[c].Text;
+                else if (it.Count > c + 3 && it[c].IsName && it[c + 1].IsOp(".") && it[c + 2].IsName && it[c + 3].IsOp(")")) { alias = it[c].Text; column = it[c + 2].Text; }
+                else continue;
+                string type = null;
+                try { type = alias != null ? DeclaredType("main", TableOf(t, from, alias), column) : UniqueType(t, from, column); } catch (SqliteException) { }
+                if (type != null && (type.Contains("money") || type.StartsWith("decimal") || type.StartsWith("numeric") || type == "float" || type == "real"))
+                { hints[k] = type.StartsWith("decimal") || type.StartsWith("numeric") ? "decimal(38" + (type.Contains(",") ? type.Substring(type.IndexOf(',')) : ",0)") : type; any = true; }
+            }
+            return any ? hints : null;
+        }
+
+        // The table an alias of the FROM clause stands for (or the name itself).
+        static string TableOf(List<Tok> t, int from, string alias)
+        {
+            for (int i = from + 1; i + 1 < t.Count; i++)
+            {
+                if (!t[i].IsName) continue;
+                int j = i + 1; if (t[j].Is("AS") && j + 1 < t.Count) j++;
+                if (t[j].IsName && t[j].Text.Equals(alias, StringComparison.OrdinalIgnoreCase) && !t[i].IsOp(".")) return t[i].Text;
+            }
+            return alias;
+        }
+
+        // The declared type of a column among the FROM clause's tables, when exactly one has it.
+        string UniqueType(List<Tok> t, int from, string column)
+        {
+            string found = null;
+            for (int i = from + 1; i < t.Count; i++)
+            {
+                if (!t[i].IsName || (i > 0 && t[i - 1].IsOp(".")) || (i + 1 < t.Count && t[i + 1].IsOp("."))) continue;
+                string type = DeclaredType("main", t[i].Text, column);
+                if (type != null) { if (found != null && found != type) return null; found = type; }
+            }
+            return found;
         }
 
         readonly Dictionary<string, string> declared = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
