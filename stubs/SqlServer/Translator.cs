@@ -32,7 +32,7 @@ namespace SqlServer
             { "REPLICATE", "tsql_replicate" }, { "STR", "tsql_str" }, { "ISNUMERIC", "tsql_isnumeric" }, { "ISDATE", "tsql_isdate" },
             { "ASCII", "unicode" }, { "NCHAR", "char" }, { "CONCAT", "tsql_concat" }, { "COUNT_BIG", "count" }, { "REVERSE", "tsql_reverse" },
             { "ROUND", "tsql_round" }, { "CDATE", "tsql_cdate" }, { "CSTR", "tsql_cstr" }, { "CDBL", "tsql_cdbl" }, { "CINT", "tsql_cint" },
-            { "CLNG", "tsql_cint" }, { "UCASE", "upper" }, { "LCASE", "lower" }, { "MID", "substr" }, { "TRIM", "trim" }, { "FORMAT", "tsql_format" },
+            { "CLNG", "tsql_cint" }, { "VAL", "tsql_cdbl" }, { "NOW", "tsql_getdate" }, { "DATALENGTH", "length" }, { "UCASE", "upper" }, { "LCASE", "lower" }, { "MID", "substr" }, { "TRIM", "trim" }, { "FORMAT", "tsql_format" },
         };
 
         static readonly HashSet<string> TextFunctions = new HashSet<string>(StringComparer.OrdinalIgnoreCase)
@@ -98,7 +98,14 @@ namespace SqlServer
                 if (k.Is("COLLATE") && next != null) { o.Add(k); o.Add(Raw("NOCASE")); i++; continue; }
                 if (k.Kind == TokKind.Word && k.Text.StartsWith("#")) { o.Add(new Tok(TokKind.Quoted, k.Text)); continue; }
                 if (k.Kind == TokKind.Date) { o.Add(new Tok(TokKind.Str, Functions.Canonical(Functions.ParseDate(k.Text, false)))); continue; }
-                if (k.Kind == TokKind.Str) { o.Add(new Tok(TokKind.Str, NormalizeDateLiteral(k.Text))); continue; }
+                if (k.Kind == TokKind.Str)
+                {
+                    // Jet's LIKE wildcards * and ? in a pattern that has none of SQL's
+                    if (o.Count > 0 && o[o.Count - 1].Is("LIKE") && k.Text.Contains("*") && !k.Text.Contains("%"))
+                    { o.Add(new Tok(TokKind.Str, k.Text.Replace('*', '%').Replace('?', '_'))); continue; }
+                    o.Add(new Tok(TokKind.Str, NormalizeDateLiteral(k.Text))); continue;
+                }
+                if (k.Is("DISTINCTROW")) { o.Add(Raw("DISTINCT")); continue; }
                 if (k.Kind == TokKind.SysVar)
                 {
                     string u = k.Text.ToUpperInvariant();
