@@ -364,7 +364,7 @@ namespace SqlServer
             var cmd = conn.CreateCommand();
             cmd.CommandText = tr.Serialize(toks);
             if (Trace) Console.Error.WriteLine("[" + Database + "] " + cmd.CommandText);
-            foreach (var k in toks.Where(x => x.Kind == TokKind.Var).Select(x => x.Text).Distinct(StringComparer.OrdinalIgnoreCase))
+            foreach (var k in toks.Where(x => x.Kind == TokKind.Var && !IsTableVariable(x.Text)).Select(x => x.Text).Distinct(StringComparer.OrdinalIgnoreCase))
             {
                 Variable v;
                 if (!vars.TryGetValue(k, out v)) throw new TSqlError(137, "Must declare the scalar variable \"" + k + "\".");
@@ -460,7 +460,16 @@ namespace SqlServer
                 if (item.Count < 2 || item[0].Kind != TokKind.Var) continue;
                 int i = 1; if (item[i].Is("AS")) i++;
                 string type = item[i].Text.ToLowerInvariant();
-                if (type == "table" || type == "cursor") throw new TSqlError(50000, "DECLARE " + type + " is not supported by the stand-in.");
+                if (type == "table")
+                {
+                    // DECLARE @t TABLE (...): a temporary table named "@t"
+                    Exec("DROP TABLE IF EXISTS temp.\"" + item[0].Text + "\"");
+                    var q = new List<Tok> { Translator.Raw("CREATE TEMP TABLE"), new Tok(TokKind.Quoted, item[0].Text) }; q.AddRange(item.Skip(i + 1));
+                    vars[item[0].Text] = new Variable { Type = "table" };
+                    Query(Schema.CreateTable(q), 0); textColumns = null; declared.Clear();
+                    continue;
+                }
+                if (type == "cursor") throw new TSqlError(50000, "DECLARE CURSOR is not supported by the stand-in.");
                 int eq = item.FindIndex(x => x.IsOp("="));
                 var v = new Variable { Type = type, IsText = IsTextType(type) };
                 vars[item[0].Text] = v;
@@ -906,6 +915,8 @@ namespace SqlServer
             }
             bool v; return textColumns.TryGetValue(name, out v) && v;
         }
+
+        public bool IsTableVariable(string name) { Variable v; return vars.TryGetValue(name, out v) && v.Type == "table"; }
 
         public bool IsTextVariable(string name) { Variable v; return vars.TryGetValue(name, out v) && (v.IsText || (v.Type == null && v.Value is string)); }
 

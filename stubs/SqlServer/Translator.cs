@@ -16,6 +16,7 @@ namespace SqlServer
         string Database { get; }
         void Attach(string database);
         void RefreshDatabases();
+        bool IsTableVariable(string name);
         object SysVar(string name);
     }
 
@@ -97,6 +98,7 @@ namespace SqlServer
                 { i += 2; continue; }
                 if (k.Is("COLLATE") && next != null) { o.Add(k); o.Add(Raw("NOCASE")); i++; continue; }
                 if (k.Kind == TokKind.Word && k.Text.StartsWith("#")) { o.Add(new Tok(TokKind.Quoted, k.Text)); continue; }
+                if (k.Kind == TokKind.Var && ctx.IsTableVariable(k.Text)) { o.Add(new Tok(TokKind.Quoted, k.Text)); continue; }
                 if (k.Kind == TokKind.Date) { o.Add(new Tok(TokKind.Str, Functions.Canonical(Functions.ParseDate(k.Text, false)))); continue; }
                 if (k.Kind == TokKind.Str)
                 {
