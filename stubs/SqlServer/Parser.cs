@@ -103,7 +103,7 @@ namespace SqlServer
                 else if (k.IsOp(";") && depth == 0) break;
                 else if (k.Is("CASE")) caseDepth++;
                 else if (k.Is("END") && caseDepth > 0) caseDepth--;
-                else if (depth == 0 && caseDepth == 0 && k.Kind == TokKind.Word && Starts.Contains(k.Text) && !Continues(first, k, toks[toks.Count - 1], sawSet, sawSelect))
+                else if (depth == 0 && caseDepth == 0 && k.Kind == TokKind.Word && Starts.Contains(k.Text) && !Continues(first, k, toks[toks.Count - 1], i + 1 < t.Count ? t[i + 1] : null, sawSet, sawSelect))
                     break;
                 if (depth == 0 && k.Is("SET")) sawSet = true;
                 if (depth == 0 && (k.Is("SELECT") || k.Is("VALUES"))) sawSelect = true;
@@ -112,7 +112,7 @@ namespace SqlServer
             return new Stmt { Kind = "simple", Tokens = toks, Source = src };
         }
 
-        static bool Continues(Tok first, Tok k, Tok prev, bool sawSet, bool sawSelect)
+        static bool Continues(Tok first, Tok k, Tok prev, Tok next, bool sawSet, bool sawSelect)
         {
             if ((prev.Is("ON") || prev.Is("FOR")) && (k.Is("DELETE") || k.Is("UPDATE") || k.Is("INSERT"))) return true;
             if (prev.Is("FOR") && k.Is("SELECT")) return true;
@@ -120,7 +120,7 @@ namespace SqlServer
                 return prev.Is("UNION") || prev.Is("ALL") || prev.Is("EXCEPT") || prev.Is("INTERSECT") || prev.Is("AS")
                     || ((first.Is("INSERT") || first.Is("WITH")) && !sawSelect);
             if (k.Is("SET")) return first.Is("UPDATE") && !sawSet;
-            if (k.Is("DROP") || k.Is("ALTER")) return first.Is("ALTER") && prev.IsName && !prev.Is("END");
+            if (k.Is("DROP") || k.Is("ALTER")) return first.Is("ALTER") && next != null && (next.Is("CONSTRAINT") || next.Is("COLUMN"));
             if (k.Is("EXEC") || k.Is("EXECUTE")) return first.Is("INSERT") && !sawSelect;
             return false;
         }
