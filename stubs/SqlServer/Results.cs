@@ -39,6 +39,7 @@ namespace SqlServer
                     if (!string.IsNullOrEmpty(table) && !string.IsNullOrEmpty(column))
                     {
                         full[i] = declaredType(info["BaseCatalogName"] as string, table, column);
+                        if (!string.IsNullOrEmpty(full[i])) decl[i] = full[i].Split('(')[0].Trim();
                         cols[i].Identity = info["IsAutoIncrement"] is bool && (bool)info["IsAutoIncrement"];
                         cols[i].NotNull = info["AllowDBNull"] is bool && !(bool)info["AllowDBNull"];
                     }
