@@ -88,68 +88,79 @@ Public Class AccountingAllocation
 #Region "Properties"
     Public Property Amount() As Decimal Implements IAccountingAllocation.Amount
         Get
-            Return Nothing
+            Return mAmount
         End Get
         Set(ByVal value As Decimal)
+            mAmount = value
         End Set
     End Property
 
     Public Property IsDeemedPositive() As Boolean Implements IAccountingAllocation.IsDeemedPositive
         Get
-            Return False
+            Return mIsDeemedPositive
         End Get
         Set(ByVal value As Boolean)
+            mIsDeemedPositive = value
         End Set
     End Property
     Public Property LedgerName() As String Implements IAccountingAllocation.LedgerName
         Get
-            Return Nothing
+            Return mLedgerName
         End Get
         Set(ByVal value As String)
+            mLedgerName = value
         End Set
     End Property
     Public ReadOnly Property List_BillAllocations() As IBillAllocations Implements IAccountingAllocation.List_BillAllocations
         Get
-            Return Nothing
+            If mLIST_BILLALLOCATIONS Is Nothing Then mLIST_BILLALLOCATIONS = New BillAllocations
+            Return mLIST_BILLALLOCATIONS
         End Get
     End Property
     Public ReadOnly Property List_CategoryAllocations() As ICategoryAllocations Implements IAccountingAllocation.List_CategoryAllocations
         Get
-            Return Nothing
+            If mLIST_CATEGORYALLOCATIONS Is Nothing Then mLIST_CATEGORYALLOCATIONS = New CategoryAllocations
+            Return mLIST_CATEGORYALLOCATIONS
         End Get
     End Property
     Public ReadOnly Property List_InventoryAllocations() As IInventoryAllocations Implements IAccountingAllocation.List_InventoryAllocations
         Get
-            Return Nothing
+            If mLIST_INVENTORYALLOCATIONS Is Nothing Then mLIST_INVENTORYALLOCATIONS = New InventoryAllocations
+            Return mLIST_INVENTORYALLOCATIONS
         End Get
     End Property
     Public ReadOnly Property List_TaxBillAllocations() As ITaxBillAllocations Implements IAccountingAllocation.List_TaxBillAllocations
         Get
-            Return Nothing
+            If mLIST_TAXBILLALLOCATIONS Is Nothing Then mLIST_TAXBILLALLOCATIONS = New TaxBillAllocations
+            Return mLIST_TAXBILLALLOCATIONS
         End Get
     End Property
     Public ReadOnly Property List_InterestCollections() As IInterestCollections Implements IAccountingAllocation.List_InterestCollections
         Get
-            Return Nothing
+            If mLIST_INTERESTCOLLECTIONS Is Nothing Then mLIST_INTERESTCOLLECTIONS = New InterestCollections
+            Return mLIST_INTERESTCOLLECTIONS
         End Get
     End Property
     Public ReadOnly Property List_TDSDeductions() As ITDSDeductions Implements IAccountingAllocation.List_TDSDeductions
         Get
-            Return Nothing
+            If mLIST_TDSDeductions Is Nothing Then mLIST_TDSDeductions = New TDSDeductions
+            Return mLIST_TDSDeductions
         End Get
     End Property
     Public Property Narration() As String Implements IAccountingAllocation.Narration
         Get
-            Return Nothing
+            Return mNarration
         End Get
         Set(ByVal value As String)
+            mNarration = value
         End Set
     End Property
     Public Property RateOfInvoiceTax() As Decimal Implements IAccountingAllocation.RateOfInvoiceTax
         Get
-            Return Nothing
+            Return mRateOfInvoiceTax
         End Get
         Set(ByVal value As Decimal)
+            mRateOfInvoiceTax = value
         End Set
     End Property
     Public Property TaxClassificationName() As eTaxClassification Implements IAccountingAllocation.TaxClassificationName
@@ -161,37 +172,42 @@ Public Class AccountingAllocation
     End Property
     Public Property TDSPartyName() As String Implements IAccountingAllocation.TDSPartyName
         Get
-            Return Nothing
+            Return mTDSPartyName
         End Get
         Set(ByVal value As String)
+            mTDSPartyName = value
         End Set
     End Property
     Public Property TypeOfDuty() As eTypeOfCalculations Implements IAccountingAllocation.TypeOfDuty
         Get
-            Return Nothing
+            Return mTypeOfDuty
         End Get
         Set(ByVal value As eTypeOfCalculations)
+            mTypeOfDuty = value
         End Set
     End Property
     Public Property VATAssessableValue() As Decimal Implements IAccountingAllocation.VATAssessableValue
         Get
-            Return Nothing
+            Return mVATAssessableValue
         End Get
         Set(ByVal value As Decimal)
+            mVATAssessableValue = value
         End Set
     End Property
     Public Property AmountString() As String
         Get
-            Return Nothing
+            Return mAmountString
         End Get
         Set(ByVal value As String)
+            mAmountString = value
         End Set
     End Property
     Public Property LedgerID() As Integer
         Get
-            Return 0
+            Return mLedgerID
         End Get
         Set(ByVal value As Integer)
+            mLedgerID = value
         End Set
     End Property
     ''' <summary>
@@ -205,100 +221,114 @@ Public Class AccountingAllocation
     End Property
     Public Property AdditionalAccountingDetails() As AdditionalAccountingEntries
         Get
-            Return Nothing
+            Return mAdditionalAccountingDetails
         End Get
         Set(ByVal value As AdditionalAccountingEntries)
+            mAdditionalAccountingDetails = value
         End Set
     End Property
     Public Property TDSPartyID() As Integer
         Get
-            Return 0
+            Return mTDSPartyID
         End Get
         Set(ByVal value As Integer)
+            mTDSPartyID = value
         End Set
     End Property
     Public Property CustomerAccount() As ILedger Implements IAccountingAllocation.CustomerAccount
         Get
-            Return Nothing
+            Return mCustomerAccount
         End Get
         Set(ByVal value As ILedger)
+            mCustomerAccount = value
         End Set
     End Property
     Public Property CreditCardNo() As String Implements IAccountingAllocation.CreditCardNo
         Get
-            Return Nothing
+            Return mCardNo
         End Get
         Set(ByVal value As String)
+            mCardNo = value
         End Set
     End Property
     Public Property BankName() As String Implements IAccountingAllocation.BankName
         Get
-            Return Nothing
+            Return mBankName
         End Get
         Set(ByVal value As String)
+            mBankName = value
         End Set
     End Property
     Public Property ChequeNo() As String Implements IAccountingAllocation.ChequeNo
         Get
-            Return Nothing
+            Return mChequeNo
         End Get
         Set(ByVal value As String)
+            mChequeNo = value
         End Set
     End Property
     Public Property CashTendered() As Decimal Implements IAccountingAllocation.CashTendered
         Get
-            Return Nothing
+            Return mCashTendered
         End Get
         Set(ByVal value As Decimal)
+            mCashTendered = value
         End Set
     End Property
     Public Property Balance() As Decimal Implements IAccountingAllocation.Balance
         Get
-            Return Nothing
+            Return mBalance
         End Get
         Set(ByVal value As Decimal)
+            mBalance = value
         End Set
     End Property
     Public Property PaymentMode() As ePaymentMode Implements IAccountingAllocation.PaymentMode
         Get
-            Return Nothing
+            Return mPaymentMode
         End Get
         Set(ByVal value As ePaymentMode)
+            mPaymentMode = value
         End Set
     End Property
     Public Property RemoveZeroEntries() As Boolean Implements IAccountingAllocation.RemoveZeroEntries
         Get
-            Return False
+            Return mRemoveZeroEntries
         End Get
         Set(ByVal value As Boolean)
+            mRemoveZeroEntries = value
         End Set
     End Property
     Public Property STCRADJPercent() As Decimal Implements IAccountingAllocation.STCRADJPercent
         Get
-            Return Nothing
+            Return mSTCRAdjPercent
         End Get
         Set(ByVal value As Decimal)
+            mSTCRAdjPercent = value
         End Set
     End Property
     Public Property IsDrBackgroundEntry() As Boolean Implements IAccountingAllocation.IsDrBackgroundEntry
         Get
-            Return False
+            Return mIsDrBackgroundEntry
         End Get
         Set(ByVal value As Boolean)
+            mIsDrBackgroundEntry = value
         End Set
     End Property
     Public Property LedgerFromItem() As Boolean Implements IAccountingAllocation.LedgerFromItem
         Get
-            Return False
+            Return mLedgerFromItem
         End Get
         Set(ByVal value As Boolean)
+            mLedgerFromItem = value
         End Set
     End Property
     Public Property SerialNumInPla() As String Implements IAccountingAllocation.SerialNumInPla
         Get
-            Return Nothing
+            Return mSerialNumInPla
         End Get
         Set(ByVal value As String)
+            mSerialNumInPla = value
         End Set
     End Property
 
@@ -465,31 +495,35 @@ Public Class AccountingAllocation
 
     Public Property ForexAmount() As Decimal
         Get
-            Return Nothing
+            Return mForexAmount
         End Get
         Set(ByVal value As Decimal)
+            mForexAmount = value
         End Set
     End Property
     Public Property CurrencyID() As Integer
         Get
-            Return 0
+            Return mCurrencyID
         End Get
         Set(ByVal value As Integer)
+            mCurrencyID = value
         End Set
     End Property
     Public Property ConversionRate() As Decimal
         Get
-            Return Nothing
+            Return mConversionRate
         End Get
         Set(ByVal value As Decimal)
+            mConversionRate = value
         End Set
     End Property
 
     Public Property TenderID() As Integer
         Get
-            Return 0
+            Return mTenderID
         End Get
         Set(ByVal value As Integer)
+            mTenderID = value
         End Set
     End Property
     ''' <summary>
@@ -498,30 +532,34 @@ Public Class AccountingAllocation
     ''' </summary>
     Public Property VoucherFBTCategoryID() As Integer Implements IAccountingAllocation.VoucherFBTCategoryID
         Get
-            Return 0
+            Return mVoucherFBTCategoryID
         End Get
         Set(ByVal value As Integer)
+            mVoucherFBTCategoryID = value
         End Set
     End Property
     Public Property TypeOfTaxPayment() As eTypeOfTaxPayment Implements IAccountingAllocation.TypeOfTaxPayment
         Get
-            Return Nothing
+            Return mTypeOfTaxPayment
         End Get
         Set(ByVal value As eTypeOfTaxPayment)
+            mTypeOfTaxPayment = value
         End Set
     End Property
     Public Property VoucherRowType() As eVoucherRowType
         Get
-            Return Nothing
+            Return mVoucherRowType
         End Get
         Set(ByVal value As eVoucherRowType)
+            mVoucherRowType = value
         End Set
     End Property
     Public Property SalesVoucherNo() As String
         Get
-            Return Nothing
+            Return mSalesVoucherNo
         End Get
         Set(ByVal value As String)
+            mSalesVoucherNo = value
         End Set
     End Property
 

@@ -85,9 +85,10 @@ End Class
     #Region "IJournal Member"
     Public Property SetOffClaimable() As eSetOffClaimable Implements IJournal.SetOffClaimable
         Get
-            Return Nothing
+            Return MyBase.SetOffClaimable
         End Get
         Set(ByVal Value As eSetOffClaimable)
+            MyBase.SetOffClaimable = Value
         End Set
     End Property
     #End Region
@@ -103,30 +104,34 @@ End Class
     #Region "IReceipt Member"
     Public Property ExciseRules() As IReceiptExciseRules Implements IReceipt.ExciseRules
         Get
-            Return Nothing
+            Return MyBase.ExciseRules
         End Get
         Set(ByVal Value As IReceiptExciseRules)
+            MyBase.ExciseRules = Value
         End Set
     End Property
     Public Property ExMfg_DutyAdjustmentType() As eExciseDutyAdjustmentType Implements IReceipt.ExMfg_DutyAdjustmentType
         Get
-            Return Nothing
+            Return MyBase.ExMfg_DutyAdjustmentType
         End Get
         Set(ByVal Value As eExciseDutyAdjustmentType)
+            MyBase.ExMfg_DutyAdjustmentType = Value
         End Set
     End Property
     Public Property ChequeDate() As Date Implements IReceipt.ChequeDate
         Get
-            Return Nothing
+            Return MyBase.ChequeDate
         End Get
         Set(ByVal Value As Date)
+            MyBase.ChequeDate = Value
         End Set
     End Property
     Public Property NameOnReceipt() As String Implements IReceipt.NameOnReceipt
         Get
-            Return Nothing
+            Return MyBase.NameOnReceipt
         End Get
         Set(ByVal Value As String)
+            MyBase.NameOnReceipt = Value
         End Set
     End Property
     #End Region
@@ -134,8 +139,7 @@ End Class
 End Class
 ''' <summary>
 ''' Sales, debit note, credit note and purchase vouchers expose the same six CST form issue and
-''' receipt fields. Each class declares its own set, tied to its own interface, so a change to one
-''' does not reach the others.
+''' receipt fields, each class through its own interface; all of them keep the voucher's values.
 ''' </summary>
 <Serializable()> Public Class SalesVoucher
     Inherits GeneralVoucher
@@ -143,44 +147,50 @@ End Class
     #Region "ISalesVoucher Member"
     Public Property CSTFormIssueDate() As Date Implements ISalesVoucher.CSTFormIssueDate
         Get
-            Return Nothing
+            Return MyBase.CSTFormIssueDate
         End Get
         Set(ByVal Value As Date)
+            MyBase.CSTFormIssueDate = Value
         End Set
     End Property
     Public Property CSTFormIssueNumber() As String Implements ISalesVoucher.CSTFormIssueNumber
         Get
-            Return Nothing
+            Return MyBase.CSTFormIssueNumber
         End Get
         Set(ByVal Value As String)
+            MyBase.CSTFormIssueNumber = Value
         End Set
     End Property
     Public Property CSTFormIssueType() As String Implements ISalesVoucher.CSTFormIssueType
         Get
-            Return Nothing
+            Return MyBase.CSTFormIssueType
         End Get
         Set(ByVal Value As String)
+            MyBase.CSTFormIssueType = Value
         End Set
     End Property
     Public Property CSTFormRecvDate() As Date Implements ISalesVoucher.CSTFormRecvDate
         Get
-            Return Nothing
+            Return MyBase.CSTFormRecvDate
         End Get
         Set(ByVal Value As Date)
+            MyBase.CSTFormRecvDate = Value
         End Set
     End Property
     Public Property CSTFormRecvNumber() As String Implements ISalesVoucher.CSTFormRecvNumber
         Get
-            Return Nothing
+            Return MyBase.CSTFormRecvNumber
         End Get
         Set(ByVal Value As String)
+            MyBase.CSTFormRecvNumber = Value
         End Set
     End Property
     Public Property CSTFormRecvType() As String Implements ISalesVoucher.CSTFormRecvType
         Get
-            Return Nothing
+            Return MyBase.CSTFormRecvType
         End Get
         Set(ByVal Value As String)
+            MyBase.CSTFormRecvType = Value
         End Set
     End Property
     ''' <summary>
@@ -190,9 +200,10 @@ End Class
     ''' </summary>
     Public Shadows Property Reference() As String Implements ISalesVoucher.Reference
         Get
-            Return Nothing
+            Return MyBase.Reference
         End Get
         Set(ByVal Value As String)
+            MyBase.Reference = Value
         End Set
     End Property
     #End Region
@@ -204,44 +215,50 @@ End Class
     #Region "IDebitNote Member"
     Public Property CSTFormIssueDate() As Date Implements IDebitNote.CSTFormIssueDate
         Get
-            Return Nothing
+            Return MyBase.CSTFormIssueDate
         End Get
         Set(ByVal Value As Date)
+            MyBase.CSTFormIssueDate = Value
         End Set
     End Property
     Public Property CSTFormIssueNumber() As String Implements IDebitNote.CSTFormIssueNumber
         Get
-            Return Nothing
+            Return MyBase.CSTFormIssueNumber
         End Get
         Set(ByVal Value As String)
+            MyBase.CSTFormIssueNumber = Value
         End Set
     End Property
     Public Property CSTFormIssueType() As String Implements IDebitNote.CSTFormIssueType
         Get
-            Return Nothing
+            Return MyBase.CSTFormIssueType
         End Get
         Set(ByVal Value As String)
+            MyBase.CSTFormIssueType = Value
         End Set
     End Property
     Public Property CSTFormRecvDate() As Date Implements IDebitNote.CSTFormRecvDate
         Get
-            Return Nothing
+            Return MyBase.CSTFormRecvDate
         End Get
         Set(ByVal Value As Date)
+            MyBase.CSTFormRecvDate = Value
         End Set
     End Property
     Public Property CSTFormRecvNumber() As String Implements IDebitNote.CSTFormRecvNumber
         Get
-            Return Nothing
+            Return MyBase.CSTFormRecvNumber
         End Get
         Set(ByVal Value As String)
+            MyBase.CSTFormRecvNumber = Value
         End Set
     End Property
     Public Property CSTFormRecvType() As String Implements IDebitNote.CSTFormRecvType
         Get
-            Return Nothing
+            Return MyBase.CSTFormRecvType
         End Get
         Set(ByVal Value As String)
+            MyBase.CSTFormRecvType = Value
         End Set
     End Property
     ''' <summary>
@@ -250,9 +267,10 @@ End Class
     ''' </summary>
     Public Shadows Property Reference() As String Implements IDebitNote.Reference
         Get
-            Return Nothing
+            Return MyBase.Reference
         End Get
         Set(ByVal Value As String)
+            MyBase.Reference = Value
         End Set
     End Property
     ''' <summary>
@@ -261,9 +279,10 @@ End Class
     ''' </summary>
     Public Property SetOffClaimable() As BELMEVEL.eSetOffClaimable Implements IDebitNote.SetOffClaimable
         Get
-            Return Nothing
+            Return MyBase.SetOffClaimable
         End Get
         Set(ByVal Value As BELMEVEL.eSetOffClaimable)
+            MyBase.SetOffClaimable = Value
         End Set
     End Property
     #End Region
@@ -274,44 +293,50 @@ End Class
     #Region "ICreditNote Member"
     Public Property CSTFormIssueDate() As Date Implements ICreditNote.CSTFormIssueDate
         Get
-            Return Nothing
+            Return MyBase.CSTFormIssueDate
         End Get
         Set(ByVal Value As Date)
+            MyBase.CSTFormIssueDate = Value
         End Set
     End Property
     Public Property CSTFormIssueNumber() As String Implements ICreditNote.CSTFormIssueNumber
         Get
-            Return Nothing
+            Return MyBase.CSTFormIssueNumber
         End Get
         Set(ByVal Value As String)
+            MyBase.CSTFormIssueNumber = Value
         End Set
     End Property
     Public Property CSTFormIssueType() As String Implements ICreditNote.CSTFormIssueType
         Get
-            Return Nothing
+            Return MyBase.CSTFormIssueType
         End Get
         Set(ByVal Value As String)
+            MyBase.CSTFormIssueType = Value
         End Set
     End Property
     Public Property CSTFormRecvDate() As Date Implements ICreditNote.CSTFormRecvDate
         Get
-            Return Nothing
+            Return MyBase.CSTFormRecvDate
         End Get
         Set(ByVal Value As Date)
+            MyBase.CSTFormRecvDate = Value
         End Set
     End Property
     Public Property CSTFormRecvNumber() As String Implements ICreditNote.CSTFormRecvNumber
         Get
-            Return Nothing
+            Return MyBase.CSTFormRecvNumber
         End Get
         Set(ByVal Value As String)
+            MyBase.CSTFormRecvNumber = Value
         End Set
     End Property
     Public Property CSTFormRecvType() As String Implements ICreditNote.CSTFormRecvType
         Get
-            Return Nothing
+            Return MyBase.CSTFormRecvType
         End Get
         Set(ByVal Value As String)
+            MyBase.CSTFormRecvType = Value
         End Set
     End Property
     ''' <summary>
@@ -320,16 +345,18 @@ End Class
     ''' </summary>
     Public Shadows Property Reference() As String Implements ICreditNote.Reference
         Get
-            Return Nothing
+            Return MyBase.Reference
         End Get
         Set(ByVal Value As String)
+            MyBase.Reference = Value
         End Set
     End Property
     Public Property SetOffClaimable() As BELMEVEL.eSetOffClaimable Implements ICreditNote.SetOffClaimable
         Get
-            Return Nothing
+            Return MyBase.SetOffClaimable
         End Get
         Set(ByVal Value As BELMEVEL.eSetOffClaimable)
+            MyBase.SetOffClaimable = Value
         End Set
     End Property
     #End Region
@@ -341,44 +368,50 @@ End Class
     #Region "IPurchaseVoucher Member"
     Public Property CSTFormIssueDate() As Date Implements IPurchaseVoucher.CSTFormIssueDate
         Get
-            Return Nothing
+            Return MyBase.CSTFormIssueDate
         End Get
         Set(ByVal Value As Date)
+            MyBase.CSTFormIssueDate = Value
         End Set
     End Property
     Public Property CSTFormIssueNumber() As String Implements IPurchaseVoucher.CSTFormIssueNumber
         Get
-            Return Nothing
+            Return MyBase.CSTFormIssueNumber
         End Get
         Set(ByVal Value As String)
+            MyBase.CSTFormIssueNumber = Value
         End Set
     End Property
     Public Property CSTFormIssueType() As String Implements IPurchaseVoucher.CSTFormIssueType
         Get
-            Return Nothing
+            Return MyBase.CSTFormIssueType
         End Get
         Set(ByVal Value As String)
+            MyBase.CSTFormIssueType = Value
         End Set
     End Property
     Public Property CSTFormRecvDate() As Date Implements IPurchaseVoucher.CSTFormRecvDate
         Get
-            Return Nothing
+            Return MyBase.CSTFormRecvDate
         End Get
         Set(ByVal Value As Date)
+            MyBase.CSTFormRecvDate = Value
         End Set
     End Property
     Public Property CSTFormRecvNumber() As String Implements IPurchaseVoucher.CSTFormRecvNumber
         Get
-            Return Nothing
+            Return MyBase.CSTFormRecvNumber
         End Get
         Set(ByVal Value As String)
+            MyBase.CSTFormRecvNumber = Value
         End Set
     End Property
     Public Property CSTFormRecvType() As String Implements IPurchaseVoucher.CSTFormRecvType
         Get
-            Return Nothing
+            Return MyBase.CSTFormRecvType
         End Get
         Set(ByVal Value As String)
+            MyBase.CSTFormRecvType = Value
         End Set
     End Property
     ''' <summary>
@@ -387,9 +420,10 @@ End Class
     ''' </summary>
     Public Shadows Property Reference() As String Implements IPurchaseVoucher.Reference
         Get
-            Return Nothing
+            Return MyBase.Reference
         End Get
         Set(ByVal Value As String)
+            MyBase.Reference = Value
         End Set
     End Property
     #End Region
@@ -405,70 +439,79 @@ End Class
     #Region "IPayment Member"
     Public ReadOnly Property LISTS_UDF() As IUDFLists Implements IPayment.LISTS_UDF
         Get
-            Return Nothing
+            Return MyBase.LISTS_UDF
         End Get
     End Property
     Public Property TDSActChallDate() As Date Implements IPayment.TDSActChallDate
         Get
-            Return Nothing
+            Return MyBase.TDSActChallDate
         End Get
         Set(ByVal Value As Date)
+            MyBase.TDSActChallDate = Value
         End Set
     End Property
     Public Property TDSChlnType() As String Implements IPayment.TDSChlnType
         Get
-            Return Nothing
+            Return MyBase.TDSChlnType
         End Get
         Set(ByVal Value As String)
+            MyBase.TDSChlnType = Value
         End Set
     End Property
     Public Property VCHTDSBankName() As String Implements IPayment.VCHTDSBankName
         Get
-            Return Nothing
+            Return MyBase.VCHTDSBankName
         End Get
         Set(ByVal Value As String)
+            MyBase.VCHTDSBankName = Value
         End Set
     End Property
     Public Property VoucherChequeName() As String Implements IPayment.VoucherChequeName
         Get
-            Return Nothing
+            Return MyBase.VoucherChequeName
         End Get
         Set(ByVal Value As String)
+            MyBase.VoucherChequeName = Value
         End Set
     End Property
     Public Property VoucherCrossComment() As String Implements IPayment.VoucherCrossComment
         Get
-            Return Nothing
+            Return MyBase.VoucherCrossComment
         End Get
         Set(ByVal Value As String)
+            MyBase.VoucherCrossComment = Value
         End Set
     End Property
     Public Property IsPaymentPeriod() As Boolean Implements IPayment.IsPaymentPeriod
         Get
-            Return Nothing
+            Return MyBase.IsPaymentPeriod
         End Get
         Set(ByVal Value As Boolean)
+            MyBase.IsPaymentPeriod = Value
         End Set
     End Property
     Public Property ExciseRules() As IPaymentExciseRules Implements IPayment.ExciseRules
         Get
-            Return Nothing
+            Return MyBase.ExciseRules
         End Get
         Set(ByVal Value As IPaymentExciseRules)
+            MyBase.ExciseRules = Value
         End Set
     End Property
     Public Property ExMfg_DutyAdjustmentType() As eExciseDutyAdjustmentType Implements IPayment.ExMfg_DutyAdjustmentType
         Get
-            Return Nothing
+            Return MyBase.ExMfg_DutyAdjustmentType
         End Get
         Set(ByVal Value As eExciseDutyAdjustmentType)
+            MyBase.ExMfg_DutyAdjustmentType = Value
         End Set
     End Property
     Public Property ChequeDate() As Date Implements IPayment.ChequeDate
         Get
-            Return Nothing
+            Return MyBase.ChequeDate
         End Get
         Set(ByVal Value As Date)
+            MyBase.ChequeDate = Value
         End Set
     End Property
     #End Region
