@@ -154,9 +154,22 @@ namespace SqlServer
                         o.Add(Raw("(SELECT min(id) FROM sysobjects WHERE lower(name) = lower(replace(replace(replace(")); i++;
                         int d = 0, j = i + 1; for (; j < t.Count; j++) { if (t[j].IsOp("(")) d++; else if (t[j].IsOp(")") && d-- == 0) break; }
                         o.AddRange(TranslateTokens(t.GetRange(i + 1, j - i - 1)));
-                        o.Add(Raw(", 'dbo.', ''), '[', ''), ']', '')))")); i = j; continue;
+                        o.Add(Raw(", '[', ''), ']', ''), 'dbo.', '')))")); i = j; continue;
                     }
                     if ((u == "ERROR_MESSAGE" || u == "ERROR_NUMBER") && i + 2 < t.Count && t[i + 2].IsOp(")")) { o.Add(Literal(ctx.SysVar(u))); i += 2; continue; }
+                    if (u == "OBJECTPROPERTY")
+                    {
+                        // OBJECTPROPERTY(id, 'IsUserTable' | 'IsView' | 'IsProcedure' | 'IsScalarFunction' ...)
+                        int d = 0, j = i + 2, comma = -1;
+                        for (; j < t.Count; j++) { if (t[j].IsOp("(")) d++; else if (t[j].IsOp(")") && d-- == 0) break; else if (d == 0 && t[j].IsOp(",")) comma = j; }
+                        if (comma > 0)
+                        {
+                            o.Add(Raw("(SELECT CASE lower(")); o.AddRange(TranslateTokens(t.GetRange(comma + 1, j - comma - 1)));
+                            o.Add(Raw(") WHEN 'isusertable' THEN x_ = 'U' WHEN 'istable' THEN x_ = 'U' WHEN 'isview' THEN x_ = 'V' WHEN 'isprocedure' THEN x_ = 'P' WHEN 'isscalarfunction' THEN x_ = 'FN' WHEN 'istrigger' THEN x_ = 'TR' ELSE 0 END FROM (SELECT id AS id_, xtype AS x_ FROM sysobjects) WHERE id_ = ("));
+                            o.AddRange(TranslateTokens(t.GetRange(i + 2, comma - i - 2))); o.Add(Raw("))"));
+                            i = j; continue;
+                        }
+                    }
                     if (u == "DB_NAME") { o.Add(new Tok(TokKind.Str, ctx.Database)); i += 2; continue; }
                     string r;
                     if (Renames.TryGetValue(k.Text, out r))
