@@ -794,6 +794,8 @@ namespace SqlServer
             if (what == "TABLE" && create) { Query(Schema.CreateTable(t), 0); return; }
             if (what == "TABLE" && alter)
             {
+                int df = t.FindIndex(x => x.Is("DEFAULT")), forAt = t.FindLastIndex(x => x.Is("FOR"));
+                if (df > 0 && forAt > df && t.Any(x => x.Is("ADD"))) { AddDefault(t, df, forAt); return; }
                 foreach (var q in Schema.AlterTable(t)) Query(q, 0);
                 return;
             }
@@ -879,6 +881,50 @@ namespace SqlServer
                 using (var r = c.ExecuteReader()) while (r.Read()) declared[(catalog ?? "main") + "." + table + "." + r.GetString(0)] = r.GetString(1).ToLowerInvariant().Replace(" ", "");
             }
             return declared.TryGetValue(key, out type) ? type : null;
+        }
+
+        // ALTER TABLE t ADD [CONSTRAINT c] DEFAULT (x) FOR col: SQLite has no such ALTER, so the default is
+        // written into the table's stored definition (a change SQLite documents as safe: no data moves).
+        void AddDefault(List<Tok> t, int df, int forAt)
+        {
+            int i = 2; while (i + 2 < t.Count && t[i + 1].IsOp(".")) i += 2;
+            string table = t[i].Text, column = t[forAt + 1].Text;
+            string expr = new Translator(this).Translate(t.GetRange(df + 1, forAt - df - 1));
+            string sql;
+            using (var c = conn.CreateCommand())
+            {
+                c.CommandText = "SELECT sql FROM main.sqlite_master WHERE type = 'table' AND name = @t COLLATE NOCASE"; c.Parameters.AddWithValue("@t", table);
+                sql = c.ExecuteScalar() as string;
+            }
+            if (sql == null) throw new TSqlError(4902, "Cannot find the object \"" + table + "\" because it does not exist or you do not have permissions.");
+            var toks = Lexer.Lex(sql); int d = 0, start = -1;
+            for (int k = 0; k < toks.Count; k++)
+            {
+                if (toks[k].IsOp("(")) { if (d++ == 0) start = k + 1; continue; }
+                if (toks[k].IsOp(")") && --d > 0) continue;
+                if ((d == 1 && toks[k].IsOp(",")) || (d == 0 && toks[k].IsOp(")")))
+                {
+                    if (start >= 0 && start < k && toks[start].IsName && toks[start].Text.Equals(column, StringComparison.OrdinalIgnoreCase))
+                    {
+                        if (toks.Skip(start).Take(k - start).Any(x => x.Is("DEFAULT"))) return;
+                        sql = sql.Substring(0, toks[k].Pos) + " DEFAULT (" + expr + ")" + sql.Substring(toks[k].Pos);
+                        long version;
+                        using (var c = conn.CreateCommand()) { c.CommandText = "PRAGMA schema_version"; version = (long)c.ExecuteScalar(); }
+                        Exec("PRAGMA writable_schema = ON");
+                        using (var c = conn.CreateCommand())
+                        {
+                            c.CommandText = "UPDATE main.sqlite_master SET sql = @s WHERE type = 'table' AND name = @t COLLATE NOCASE";
+                            c.Parameters.AddWithValue("@s", sql); c.Parameters.AddWithValue("@t", table); c.ExecuteNonQuery();
+                        }
+                        Exec("PRAGMA schema_version = " + (version + 1));
+                        Exec("PRAGMA writable_schema = OFF");
+                        return;
+                    }
+                    start = k + 1;
+                    if (d == 0) break;
+                }
+            }
+            throw new TSqlError(1752, "Column '" + column + "' in table '" + table + "' is invalid for creating a default constraint.");
         }
 
         // ---------------- ITranslateContext ----------------
