@@ -20,6 +20,8 @@ namespace SqlServer
 
     public class TdsConnection
     {
+        // varchar/text values travel in the code page of the collation sent at login (Latin1_General: 1252).
+        static readonly Encoding Ansi = Encoding.GetEncoding(1252);
         readonly TcpClient client;
         readonly NetworkStream stream;
         int packetSize = 4096;
@@ -266,7 +268,7 @@ namespace SqlServer
                         byte[] b;
                         if (max == 0xFFFF) b = r.Plp();
                         else { int len = r.UShort(); b = len == 0xFFFF ? null : r.Bytes(len); }
-                        if (b != null) p.Value = !text ? (object)b : uni ? Encoding.Unicode.GetString(b) : Encoding.Default.GetString(b);
+                        if (b != null) p.Value = !text ? (object)b : uni ? Encoding.Unicode.GetString(b) : Ansi.GetString(b);
                         return;
                     }
                 case 0x63: case 0x23: case 0x22:
@@ -275,7 +277,7 @@ namespace SqlServer
                         c.Kind = text ? ColKind.NVarChar : ColKind.VarBinary; c.Size = -1; p.IsText = text;
                         int len = r.Int(); if (len == -1) return;
                         byte[] b = r.Bytes(len);
-                        p.Value = !text ? (object)b : t == 0x63 ? Encoding.Unicode.GetString(b) : Encoding.Default.GetString(b);
+                        p.Value = !text ? (object)b : t == 0x63 ? Encoding.Unicode.GetString(b) : Ansi.GetString(b);
                         return;
                     }
                 case 0xF1: // xml
