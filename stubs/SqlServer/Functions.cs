@@ -141,7 +141,7 @@ namespace SqlServer
                 case "dd": case "d": case "day": return "day";
                 case "wk": case "ww": case "week": return "week";
                 case "dw": case "w": case "weekday": return "weekday";
-                case "hh": case "hour": return "hour";
+                case "hh": case "h": case "hour": return "hour";
                 case "mi": case "n": case "minute": return "minute";
                 case "ss": case "s": case "second": return "second";
                 case "ms": case "millisecond": return "millisecond";

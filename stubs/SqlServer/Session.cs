@@ -38,7 +38,6 @@ namespace SqlServer
         bool inProc;
         static long nextTran;
         byte[] tranId = new byte[8];
-        static readonly object ddlLock = new object();
 
         // The catalog views the program's scripts may ask (sysobjects, sys.*, INFORMATION_SCHEMA.*), over SQLite's own.
         static readonly string[] CatalogViews =
