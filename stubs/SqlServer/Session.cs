@@ -76,9 +76,13 @@ namespace SqlServer
 
         static readonly bool Trace = Environment.GetEnvironmentVariable("SQLSERVER_TRACE") == "1";
 
+        // The file of a database: names compare without case, a new file keeps the name as written.
         public static string PathOf(string db)
         {
-            return Path.Combine(Program.DataFolder, db.Trim().ToLowerInvariant() + ".db");
+            string name = db.Trim() + ".db";
+            foreach (var f in Directory.GetFiles(Program.DataFolder, "*.db"))
+                if (string.Equals(Path.GetFileName(f), name, StringComparison.OrdinalIgnoreCase)) return f;
+            return Path.Combine(Program.DataFolder, name);
         }
 
         public void Open(string db)
