@@ -19,7 +19,7 @@ namespace SqlServer
     {
         static readonly HashSet<string> Starts = new HashSet<string>(StringComparer.OrdinalIgnoreCase)
         { "SELECT", "INSERT", "UPDATE", "DELETE", "CREATE", "ALTER", "DROP", "IF", "ELSE", "BEGIN", "END", "DECLARE", "SET", "EXEC", "EXECUTE",
-          "RETURN", "PRINT", "USE", "COMMIT", "ROLLBACK", "TRUNCATE", "WHILE", "RAISERROR", "GRANT", "SAVE", "BREAK", "CONTINUE", "THROW", "DENY", "REVOKE", "BACKUP", "RESTORE" };
+          "RETURN", "PRINT", "USE", "COMMIT", "ROLLBACK", "TRUNCATE", "WHILE", "RAISERROR", "GRANT", "SAVE", "BREAK", "CONTINUE", "THROW", "DENY", "REVOKE", "BACKUP", "RESTORE", "OPEN", "FETCH", "CLOSE", "DEALLOCATE" };
 
         readonly List<Tok> t; readonly string src; int i;
 

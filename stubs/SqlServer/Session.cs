@@ -404,6 +404,7 @@ namespace SqlServer
                 case "ROLLBACK": RollbackTran(w); return;
                 case "SAVE": case "GRANT": case "DENY": case "REVOKE": case "DBCC": case "CHECKPOINT": return;
                 case "USE": Use(b.Text); return;
+                case "OPEN": case "FETCH": case "CLOSE": case "DEALLOCATE": CursorStatement(t); return;
                 case "BACKUP": case "RESTORE": BackupRestore(t); return;
                 case "EXEC": case "EXECUTE": ExecStatement(t); return;
                 case "TRUNCATE":
@@ -424,6 +425,46 @@ namespace SqlServer
                 case "DELETE": Query(t, 0xC4); return;
                 default: Query(t, 0); return;
             }
+        }
+
+        class Cursor { public List<Tok> Query; public List<object[]> Rows; public int Next; }
+        readonly Dictionary<string, Cursor> cursors = new Dictionary<string, Cursor>(StringComparer.OrdinalIgnoreCase);
+        long fetchStatus = -1;
+
+        // OPEN c / FETCH [NEXT] FROM c INTO @a, @b / CLOSE c / DEALLOCATE c: the rows are read at OPEN.
+        void CursorStatement(List<Tok> t)
+        {
+            int from = t.FindIndex(x => x.Is("FROM"));
+            string name = CursorName(t, from);
+            Cursor c;
+            if (!cursors.TryGetValue(name, out c)) throw new TSqlError(16916, "A cursor with the name '" + name + "' does not exist.");
+            if (t[0].Is("OPEN"))
+            {
+                c.Rows = new List<object[]>(); c.Next = 0;
+                using (var cmd = Command(c.Query))
+                using (var r = cmd.ExecuteReader())
+                    while (r.Read()) { var row = new object[r.FieldCount]; for (int i = 0; i < row.Length; i++) row[i] = r.IsDBNull(i) ? null : r.GetValue(i); c.Rows.Add(row); }
+            }
+            else if (t[0].Is("FETCH"))
+            {
+                if (c.Rows == null) throw new TSqlError(16917, "Cursor is not open.");
+                int into = t.FindIndex(x => x.Is("INTO"));
+                if (c.Next >= c.Rows.Count) { fetchStatus = -1; return; }
+                var row = c.Rows[c.Next++]; fetchStatus = 0;
+                if (into > 0)
+                {
+                    var targets = t.Skip(into + 1).Where(x => x.Kind == TokKind.Var).ToList();
+                    for (int i = 0; i < targets.Count && i < row.Length; i++) vars[targets[i].Text].Value = Coerce(row[i], vars[targets[i].Text].Type);
+                }
+            }
+            else if (t[0].Is("CLOSE")) c.Rows = null;
+            else cursors.Remove(name);
+        }
+
+        static string CursorName(List<Tok> t, int from)
+        {
+            if (from > 0 && from + 1 < t.Count) return t[from + 1].Text;
+            return t.Count > 1 ? (t[1].Is("GLOBAL") && t.Count > 2 ? t[2].Text : t[1].Text) : "";
         }
 
         static int IndexAtDepth0(List<Tok> t, string word)
@@ -458,6 +499,13 @@ namespace SqlServer
 
         void Declare(List<Tok> t)
         {
+            // DECLARE name CURSOR [options] FOR select
+            int forAt = t.FindIndex(x => x.Is("FOR"));
+            if (t.Count > 2 && t[1].Kind != TokKind.Var && t.Any(x => x.Is("CURSOR")) && forAt > 0)
+            {
+                cursors[t[1].Text] = new Cursor { Query = t.Skip(forAt + 1).ToList() };
+                return;
+            }
             foreach (var item in SplitArgs(t, 1, t.Count))
             {
                 if (item.Count < 2 || item[0].Kind != TokKind.Var) continue;
@@ -993,7 +1041,7 @@ namespace SqlServer
                 case "@@VERSION": return "Microsoft SQL Server 2012 (stand-in over SQLite)";
                 case "@@SERVERNAME": return "SqlServer";
                 case "@@SPID": return 51L;
-                case "@@FETCH_STATUS": return -1L;
+                case "@@FETCH_STATUS": return fetchStatus;
                 default: return null;
             }
         }
