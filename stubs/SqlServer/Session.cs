@@ -408,7 +408,13 @@ namespace SqlServer
                 case "BACKUP": case "RESTORE": BackupRestore(t); return;
                 case "EXEC": case "EXECUTE": ExecStatement(t); return;
                 case "TRUNCATE":
-                    { var q = new List<Tok> { Translator.Raw("DELETE FROM") }; q.AddRange(t.Skip(2)); Query(q, 0xC4); return; }
+                    {
+                        // TRUNCATE TABLE also restarts the table's IDENTITY numbering
+                        var q = new List<Tok> { Translator.Raw("DELETE FROM") }; q.AddRange(t.Skip(2)); Query(q, 0xC4);
+                        try { using (var c = conn.CreateCommand()) { c.CommandText = "DELETE FROM sqlite_sequence WHERE name = @n COLLATE NOCASE"; c.Parameters.AddWithValue("@n", t[t.Count - 1].Text); c.ExecuteNonQuery(); } }
+                        catch (SqliteException) { }
+                        return;
+                    }
                 case "CREATE": case "ALTER": case "DROP": Ddl(s); return;
                 case "SELECT":
                     if (b != null && IsAssignSelect(t)) { AssignSelect(t); return; }

@@ -157,6 +157,12 @@ namespace SqlServer
                         o.Add(Raw(", '[', ''), ']', ''), 'dbo.', '')))")); i = j; continue;
                     }
                     if ((u == "ERROR_MESSAGE" || u == "ERROR_NUMBER") && i + 2 < t.Count && t[i + 2].IsOp(")")) { o.Add(Literal(ctx.SysVar(u))); i += 2; continue; }
+                    if (u == "IDENT_CURRENT")
+                    {
+                        int d = 0, j = i + 2; for (; j < t.Count; j++) { if (t[j].IsOp("(")) d++; else if (t[j].IsOp(")") && d-- == 0) break; }
+                        o.Add(Raw("(SELECT seq FROM sqlite_sequence WHERE lower(name) = lower(replace(replace(replace(")); o.AddRange(TranslateTokens(t.GetRange(i + 2, j - i - 2)));
+                        o.Add(Raw(", '[', ''), ']', ''), 'dbo.', '')))")); i = j; continue;
+                    }
                     if (u == "OBJECTPROPERTY")
                     {
                         // OBJECTPROPERTY(id, 'IsUserTable' | 'IsView' | 'IsProcedure' | 'IsScalarFunction' ...)
