@@ -127,7 +127,21 @@ namespace SqlServer
                 if (p == "weekday") return (object)d.Value.DayOfWeek.ToString();
                 return (object)DatePart(p, d.Value).ToString(Inv);
             });
+            c.CreateFunction("tsql_add", (object[] a) => Add(Arg(a, 0), Arg(a, 1)));
             c.CreateFunction("tsql_convert", (object[] a) => ConvertTo(ToText(a[0]), Arg(a, 1), a.Length > 2 && Arg(a, 2) != null ? (int)ToDouble(a[2]).Value : -1));
+        }
+
+        // SQL Server's + on values whose types were not known when the statement was translated.
+        static object Add(object x, object y)
+        {
+            if (x == null || y == null) return null;
+            if (x is string && y is string) return (string)x + (string)y;
+            if (x is long && y is long) return (long)x + (long)y;
+            if (!(x is string) && !(y is string)) return ToDouble(x) + ToDouble(y);
+            string s = (string)(x is string ? x : y); object n = x is string ? y : x; double d;
+            if (double.TryParse(s.Trim(), NumberStyles.Any, Inv, out d)) return n is long && d == Math.Floor(d) ? (object)((long)d + (long)n) : d + ToDouble(n).Value;
+            if (IsStoredDate(s)) return Canonical(ParseDate(s, false).Value.AddDays(ToDouble(n).Value));
+            return ToText(x) + ToText(y);
         }
 
         static string Part(string p)

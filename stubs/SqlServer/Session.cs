@@ -32,7 +32,7 @@ namespace SqlServer
         long rowcount;
         int lastError;
         Dictionary<string, Variable> vars = new Dictionary<string, Variable>(StringComparer.OrdinalIgnoreCase);
-        Dictionary<string, bool> textColumns;
+        Dictionary<string, char> textColumns;
         readonly HashSet<string> attached = new HashSet<string>(StringComparer.OrdinalIgnoreCase);
         TdsWriter w;
         bool inProc;
@@ -986,11 +986,13 @@ namespace SqlServer
 
         // ---------------- ITranslateContext ----------------
 
-        public bool IsTextColumn(string name)
+        // 'T' when every table that has a column of this name declares it text, 'N' when every one declares it
+        // a number, else '?'.
+        public char ColumnKind(string name)
         {
             if (textColumns == null)
             {
-                var map = new Dictionary<string, bool>(StringComparer.OrdinalIgnoreCase);
+                var map = new Dictionary<string, char>(StringComparer.OrdinalIgnoreCase);
                 var tables = new List<string>();
                 using (var c = conn.CreateCommand())
                 {
@@ -1006,22 +1008,37 @@ namespace SqlServer
                             using (var r = c.ExecuteReader())
                                 while (r.Read())
                                 {
-                                    bool text = IsTextType(r.GetString(1)) && !r.GetString(1).ToLowerInvariant().Contains("uniqueidentifier");
-                                    bool prev;
-                                    if (string.IsNullOrEmpty(r.GetString(1))) continue;
-                                    map[r.GetString(0)] = map.TryGetValue(r.GetString(0), out prev) ? prev && text : text;
+                                    char kind = KindOf(r.GetString(1)); char prev;
+                                    map[r.GetString(0)] = map.TryGetValue(r.GetString(0), out prev) && prev != kind ? '?' : kind;
                                 }
                         }
                         catch (SqliteException) { }
                     }
                 textColumns = map;
             }
-            bool v; return textColumns.TryGetValue(name, out v) && v;
+            char v; return textColumns.TryGetValue(name, out v) ? v : '?';
+        }
+
+        static char KindOf(string type)
+        {
+            type = (type ?? "").ToLowerInvariant();
+            if (type.Contains("uniqueidentifier") || type.Contains("date") || type == "") return '?';
+            if (IsTextType(type)) return 'T';
+            if (type.Contains("int") || type.Contains("dec") || type.Contains("num") || type.Contains("money") || type.Contains("float") || type.Contains("real") || type == "bit") return 'N';
+            return '?';
+        }
+
+        public char VariableKind(string name)
+        {
+            Variable v;
+            if (!vars.TryGetValue(name, out v)) return '?';
+            if (v.IsText) return 'T';
+            if (v.Type != null) return KindOf(v.Type);
+            return v.Value is string ? 'T' : v.Value is long || v.Value is double ? 'N' : '?';
         }
 
         public bool IsTableVariable(string name) { Variable v; return vars.TryGetValue(name, out v) && v.Type == "table"; }
 
-        public bool IsTextVariable(string name) { Variable v; return vars.TryGetValue(name, out v) && (v.IsText || (v.Type == null && v.Value is string)); }
 
         public void Attach(string database)
         {

@@ -11,8 +11,8 @@ namespace SqlServer
 {
     public interface ITranslateContext
     {
-        bool IsTextColumn(string name);
-        bool IsTextVariable(string name);
+        char ColumnKind(string name);      // 'T' text, 'N' number, '?' not known
+        char VariableKind(string name);
         string Database { get; }
         void Attach(string database);
         void RefreshDatabases();
@@ -303,15 +303,51 @@ namespace SqlServer
                 else cur.Add(n);
             }
             ops.Add(cur);
-            if (ops.Count < 2 || !ops.Any(IsText)) return end;
+            if (ops.Count < 2) return end;
+            var kinds = ops.Select(Kind).ToList();
+            if (kinds.All(k => k == 'N')) return end;
             var repl = new List<Node>();
-            for (int k = 0; k < ops.Count; k++)
+            if (kinds.Contains('T') && !kinds.Contains('N'))
             {
-                if (k > 0) repl.Add(new Node { Tok = Op("||") });
-                if (ops[k].Count == 1) repl.Add(ops[k][0]); else repl.Add(new Node { Kids = ops[k] });
+                for (int k = 0; k < ops.Count; k++)
+                {
+                    if (k > 0) repl.Add(new Node { Tok = Op("||") });
+                    if (ops[k].Count == 1) repl.Add(ops[k][0]); else repl.Add(new Node { Kids = ops[k] });
+                }
+            }
+            else
+            {
+                // not known at translation: tsql_add adds numbers and joins strings, by the values' types
+                Node acc = ops[0].Count == 1 ? ops[0][0] : new Node { Kids = ops[0] };
+                for (int k = 1; k < ops.Count; k++)
+                {
+                    var args = new List<Node> { acc, new Node { Tok = Op(",") } }; args.AddRange(ops[k]);
+                    acc = new Node { Func = "tsql_add", Kids = args };
+                }
+                repl.Add(acc);
             }
             nodes.RemoveRange(start, end - start); nodes.InsertRange(start, repl);
             return start + repl.Count;
+        }
+
+        char Kind(List<Node> op)
+        {
+            if (IsText(op)) return 'T';
+            if (op.Count == 1 && !op[0].IsGroup)
+            {
+                Tok t = op[0].Tok;
+                if (t.Kind == TokKind.Num) return 'N';
+                if (t.Kind == TokKind.Var) return ctx.VariableKind(t.Text);
+                if (t.IsName) return ctx.ColumnKind(t.Text);
+            }
+            if (op.Count == 3 && op[1].Tok != null && op[1].Tok.IsOp(".") && op[2].Tok != null && op[2].Tok.IsName) return ctx.ColumnKind(op[2].Tok.Text);
+            if (op.Count == 1 && op[0].IsGroup && !op[0].IsCase && op[0].Func != null)
+            {
+                string f = op[0].Func.ToLowerInvariant();
+                if (f == "count" || f == "tsql_len" || f == "tsql_charindex" || f == "tsql_datediff" || f == "tsql_datepart" || f == "tsql_year" || f == "tsql_month" || f == "tsql_day" || f == "abs" || f == "length") return 'N';
+            }
+            if (op.All(n => !n.IsGroup && (n.Tok.Kind == TokKind.Num || (n.Tok.Kind == TokKind.Op && "*/%-".Contains(n.Tok.Text))))) return 'N';
+            return '?';
         }
 
         bool IsText(List<Node> op)
@@ -322,10 +358,10 @@ namespace SqlServer
             {
                 Tok t = last.Tok;
                 if (t.Kind == TokKind.Str) return true;
-                if (t.Kind == TokKind.Var) return ctx.IsTextVariable(t.Text);
+                if (t.Kind == TokKind.Var) return ctx.VariableKind(t.Text) == 'T';
             }
             if (!last.IsGroup && last.Tok.IsName && (op.Count == 1 || (op.Count >= 3 && op[op.Count - 2].Tok != null && op[op.Count - 2].Tok.IsOp("."))))
-                return ctx.IsTextColumn(last.Tok.Text);
+                return ctx.ColumnKind(last.Tok.Text) == 'T';
             if (op.Count == 1 && last.IsGroup)
             {
                 if (last.IsCase)
