@@ -172,6 +172,66 @@ namespace SqlServer
             return result;
         }
 
+        static readonly HashSet<string> JoinWords = new HashSet<string>(StringComparer.OrdinalIgnoreCase) { "INNER", "LEFT", "RIGHT", "FULL", "CROSS", "JOIN", "OUTER" };
+
+        // T-SQL's UPDATE t SET a.x = ... FROM t a JOIN s ON cond WHERE w becomes SQLite's
+        // UPDATE t AS a SET x = ... FROM s WHERE (cond) AND (w): the target leaves the FROM list.
+        public static List<Tok> UpdateFrom(List<Tok> t)
+        {
+            int set = -1, from = -1, where = -1, d = 0;
+            for (int i = 0; i < t.Count; i++)
+            {
+                if (t[i].IsOp("(")) d++; else if (t[i].IsOp(")")) d--;
+                else if (d == 0 && set < 0 && t[i].Is("SET")) set = i;
+                else if (d == 0 && set > 0 && from < 0 && t[i].Is("FROM")) from = i;
+                else if (d == 0 && from > 0 && where < 0 && t[i].Is("WHERE")) where = i;
+            }
+            if (set < 2 || from < 0) return t;
+            if (where < 0) where = t.Count;
+            string target = t[set - 1].Text;
+            // first table of the FROM list: name[.name...] [AS] [alias]
+            int k = from + 1; while (k + 2 < where && t[k + 1].IsOp(".")) k += 2;
+            if (k >= where) return t;
+            string table = t[k].Text; int after = k + 1; string alias = null;
+            if (after < where && t[after].Is("AS")) after++;
+            if (after < where && t[after].IsName && !JoinWords.Contains(t[after].Text) && !t[after].Is("ON")) alias = t[after++].Text;
+            if (!target.Equals(table, StringComparison.OrdinalIgnoreCase) && !target.Equals(alias ?? "", StringComparison.OrdinalIgnoreCase)) return t;
+            var o = new List<Tok> { t[0] };
+            o.AddRange(t.GetRange(from + 1, k - from));
+            if (alias != null) { o.Add(Raw("AS")); o.Add(new Tok(TokKind.Quoted, alias)); }
+            o.Add(t[set]);
+            foreach (var item in Items(t, set + 1, from))
+            {
+                if (o.Count > 0 && !o[o.Count - 1].Is("SET")) o.Add(Translator.Op(","));
+                o.AddRange(item.Count > 3 && item[1].IsOp(".") && item[0].IsName ? item.Skip(2) : item);
+            }
+            var rest = t.GetRange(after, where - after); var cond = new List<Tok>();
+            if (rest.Count > 0 && rest[0].IsOp(",")) rest.RemoveAt(0);
+            else if (rest.Count > 0)
+            {
+                int j = 0; while (j < rest.Count && JoinWords.Contains(rest[j].Text) && rest[j].Kind == TokKind.Word) j++;
+                int on = -1, dd = 0, next = rest.Count;
+                for (int m = j; m < rest.Count; m++)
+                {
+                    if (rest[m].IsOp("(")) dd++; else if (rest[m].IsOp(")")) dd--;
+                    else if (dd == 0 && on < 0 && rest[m].Is("ON")) on = m;
+                    else if (dd == 0 && on > 0 && JoinWords.Contains(rest[m].Text) && rest[m].Kind == TokKind.Word) { next = m; break; }
+                }
+                if (on > 0) { cond = rest.GetRange(on + 1, next - on - 1); rest = rest.GetRange(j, on - j).Concat(rest.Skip(next)).ToList(); }
+                else rest = rest.Skip(j).ToList();
+            }
+            if (rest.Count > 0) { o.Add(Raw("FROM")); o.AddRange(rest); }
+            var w = t.Skip(where + 1).ToList();
+            if (cond.Count > 0 || w.Count > 0)
+            {
+                o.Add(Raw("WHERE"));
+                if (cond.Count > 0) { o.Add(Translator.Op("(")); o.AddRange(cond); o.Add(Translator.Op(")")); }
+                if (cond.Count > 0 && w.Count > 0) o.Add(Raw("AND"));
+                if (w.Count > 0) { o.Add(Translator.Op("(")); o.AddRange(w); o.Add(Translator.Op(")")); }
+            }
+            return o;
+        }
+
         public static List<Tok> CreateIndex(List<Tok> t)
         {
             t = Clean(t);

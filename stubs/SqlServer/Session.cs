@@ -427,7 +427,7 @@ namespace SqlServer
                     }
                     Query(t, 0xC1); return;
                 case "INSERT": Query(t, 0xC3); return;
-                case "UPDATE": Query(t, 0xC5); return;
+                case "UPDATE": Query(Schema.UpdateFrom(t), 0xC5); return;
                 case "DELETE": Query(t, 0xC4); return;
                 default: Query(t, 0); return;
             }
