@@ -1,0 +1,57 @@
+// Stand-in for DevExpress.XtraBars.Bar (DevExpress.XtraBars): a menu bar or toolbar; shown as
+// a MenuStrip holding one entry per link.
+using System.Windows.Forms;
+
+namespace DevExpress.XtraBars
+{
+    public class Bar
+    {
+        private bool visible = true;
+        private MenuStrip strip;
+
+        public Bar() { LinksPersistInfo = new LinksInfo(Relink); }
+
+        public string BarName { get; set; }
+        public string Text { get; set; }
+        public int DockCol { get; set; }
+        public int DockRow { get; set; }
+        public BarDockStyle DockStyle { get; set; } = BarDockStyle.Top;
+        public LinksInfo LinksPersistInfo { get; private set; }
+        public BarOptions OptionsBar { get; } = new BarOptions();
+        public StateAppearances BarAppearance { get; } = new StateAppearances();
+        public BarManager Manager { get; internal set; }
+
+        public bool Visible
+        {
+            get { return visible; }
+            set { visible = value; if (strip != null) strip.Visible = value; }
+        }
+
+        /// <summary>The MenuStrip showing this bar (after the manager has built it).</summary>
+        public MenuStrip Strip { get { return strip; } }
+
+        private void Relink() { if (strip != null) Build(); }
+
+        internal void Build()
+        {
+            Control host = Manager.HostFor(DockStyle);
+            if (strip == null)
+            {
+                strip = new MenuStrip { Name = BarName, Text = Text, Dock = System.Windows.Forms.DockStyle.Fill };
+                if (!BarAppearance.Normal.BackColor.IsEmpty) strip.BackColor = BarAppearance.Normal.BackColor;
+                if (host == Manager.Form) strip.Dock = System.Windows.Forms.DockStyle.Top;
+                host.Controls.Add(strip);
+                if (host != Manager.Form && Manager.Form is Form f && f.MainMenuStrip == null && Manager.MainMenu == this)
+                    f.MainMenuStrip = strip;
+            }
+            strip.ImageList = Manager.Images as ImageList;
+            LinksPersistInfo.Fill(strip.Items);
+            strip.Visible = visible;
+            if (host is BarDockControl dc)
+            {
+                if (DockStyle == BarDockStyle.Left || DockStyle == BarDockStyle.Right) dc.Width = strip.PreferredSize.Width;
+                else dc.Height = visible ? strip.PreferredSize.Height : 0;
+            }
+        }
+    }
+}

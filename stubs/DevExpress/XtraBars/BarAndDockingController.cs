@@ -1,0 +1,19 @@
+// Stand-in for DevExpress.XtraBars.BarAndDockingController (DevExpress.XtraBars): shared look
+// settings of bars (only stored).
+using System.ComponentModel;
+
+namespace DevExpress.XtraBars
+{
+    public class BarAndDockingController : Component, ISupportInitialize
+    {
+        public BarAndDockingController() { }
+        public BarAndDockingController(IContainer container) { container?.Add(this); }
+
+        public object Images { get; set; }
+        public string PaintStyleName { get; set; } = "Default";
+        public BarManagerAppearances AppearancesBar { get; } = new BarManagerAppearances();
+
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+}

@@ -1,0 +1,7 @@
+// Stand-in for DevExpress.XtraBars.BarButtonItem (DevExpress.XtraBars): a command item.
+namespace DevExpress.XtraBars
+{
+    public class BarButtonItem : BarItem
+    {
+    }
+}

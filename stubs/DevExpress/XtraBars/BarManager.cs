@@ -1,0 +1,55 @@
+// Stand-in for DevExpress.XtraBars.BarManager (DevExpress.XtraBars): owns a form's bars and
+// items; at EndInit it builds each visible Bar as a real MenuStrip in the form's matching
+// BarDockControl (or on the form itself), so the items work as menu items.
+using System.Collections.Generic;
+using System.ComponentModel;
+using System.Windows.Forms;
+using DevExpress.XtraEditors.Repository;
+
+namespace DevExpress.XtraBars
+{
+    public class BarManager : Component, ISupportInitialize
+    {
+        private bool initializing;
+        private object images;
+
+        public BarManager() { Bars = new BarCollection(this); Items = new BarItems(this); }
+        public BarManager(IContainer container) : this() { container?.Add(this); }
+
+        public BarCollection Bars { get; private set; }
+        public BarItems Items { get; private set; }
+        public List<BarDockControl> DockControls { get; } = new List<BarDockControl>();
+        public List<RepositoryItem> RepositoryItems { get; } = new List<RepositoryItem>();
+        public Control Form { get; set; }
+        public Bar MainMenu { get; set; }
+        public int MaxItemId { get; set; }
+        public BarAndDockingController Controller { get; set; }
+
+        /// <summary>The ImageList the items' ImageIndex points into.</summary>
+        public object Images
+        {
+            get { return images; }
+            set { images = value; Rebuild(); }
+        }
+
+        public void BeginInit() { initializing = true; }
+        public void EndInit() { initializing = false; Rebuild(); }
+
+        /// <summary>Builds (again) the strip of every bar.</summary>
+        internal void Rebuild()
+        {
+            if (initializing || Form == null) return;
+            foreach (Bar bar in Bars) bar.Build();
+        }
+
+        /// <summary>The control a bar's strip goes into: the dock control on its side, else the form.</summary>
+        internal Control HostFor(BarDockStyle style)
+        {
+            DockStyle d = style == BarDockStyle.Bottom ? DockStyle.Bottom : style == BarDockStyle.Left ? DockStyle.Left
+                : style == BarDockStyle.Right ? DockStyle.Right : DockStyle.Top;
+            foreach (BarDockControl c in DockControls)
+                if (c.Dock == d) { c.Manager = this; return c; }
+            return Form;
+        }
+    }
+}

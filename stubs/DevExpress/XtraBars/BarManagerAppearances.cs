@@ -1,0 +1,11 @@
+// Stand-in for DevExpress.XtraBars.BarManagerAppearances (DevExpress.XtraBars): appearances of
+// docked bars (only stored).
+using DevExpress.Utils;
+
+namespace DevExpress.XtraBars
+{
+    public class BarManagerAppearances
+    {
+        public AppearanceObject DockedBar { get; } = new AppearanceObject();
+    }
+}

@@ -1,0 +1,13 @@
+// Stand-in for DevExpress.XtraBars.LinkPersistInfo (DevExpress.XtraBars): one link of a bar
+// or sub menu to an item, optionally starting a group (a separator before it).
+namespace DevExpress.XtraBars
+{
+    public class LinkPersistInfo
+    {
+        public LinkPersistInfo(BarItem item) : this(item, false) { }
+        public LinkPersistInfo(BarItem item, bool beginGroup) { Item = item; BeginGroup = beginGroup; }
+
+        public BarItem Item { get; set; }
+        public bool BeginGroup { get; set; }
+    }
+}

@@ -1,0 +1,27 @@
+// Stand-in for DevExpress.XtraScheduler.AppointmentStorage (DevExpress.XtraScheduler): the
+// appointments of a SchedulerStorage and their field mappings.
+using System.Collections.ObjectModel;
+
+namespace DevExpress.XtraScheduler
+{
+    public class AppointmentStorage : Collection<Appointment>
+    {
+        private readonly SchedulerStorage owner;
+        internal AppointmentStorage(SchedulerStorage owner) { this.owner = owner; }
+
+        public AppointmentMappingInfo Mappings { get; } = new AppointmentMappingInfo();
+
+        protected override void InsertItem(int index, Appointment item)
+        {
+            base.InsertItem(index, item);
+            owner.RaiseInserted(item);
+        }
+
+        protected override void RemoveItem(int index)
+        {
+            Appointment a = this[index];
+            base.RemoveItem(index);
+            owner.RaiseDeleted(a);
+        }
+    }
+}

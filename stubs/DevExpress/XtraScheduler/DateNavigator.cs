@@ -1,0 +1,35 @@
+// Stand-in for DevExpress.XtraScheduler.DateNavigator (DevExpress.XtraScheduler): a month
+// calendar; choosing a date raises EditDateModified.
+using System;
+using System.ComponentModel;
+using System.Windows.Forms;
+
+namespace DevExpress.XtraScheduler
+{
+    public class DateNavigator : MonthCalendar, ISupportInitialize
+    {
+        public DateNavigator()
+        {
+            MaxSelectionCount = 1;
+            DateSelected += delegate { EditDateModified?.Invoke(this, EventArgs.Empty); };
+        }
+
+        public event EventHandler EditDateModified;
+
+        public bool AllowBorders { get; set; }
+        public int WeekCount { get; set; } = 1;
+        public CalendarAppearance CalendarAppearance { get; } = new CalendarAppearance();
+
+        public DateTime DateTime
+        {
+            get { return SelectionStart; }
+            set { SetDate(value); }
+        }
+
+        public void GoToNextPage() { SetDate(SelectionStart.AddMonths(1)); }
+        public void GoToPrevPage() { SetDate(SelectionStart.AddMonths(-1)); }
+
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+}

@@ -1,0 +1,78 @@
+// Stand-in for DevExpress.XtraScheduler.SchedulerControl (DevExpress.XtraScheduler): shows the
+// storage's appointments of the active view's period (day, work week, week, month or
+// timeline) from Start, as a list.
+using System;
+using System.Windows.Forms;
+using DevExpress.Utils;
+
+namespace DevExpress.XtraScheduler
+{
+    public class SchedulerControl : ListView
+    {
+        private SchedulerViewType viewType = SchedulerViewType.Day;
+        private DateTime start = DateTime.Today;
+        private SchedulerStorage storage;
+
+        public SchedulerControl()
+        {
+            View = System.Windows.Forms.View.Details;
+            FullRowSelect = true;
+            Columns.Add("Start", 130);
+            Columns.Add("End", 130);
+            Columns.Add("Subject", 200);
+            Columns.Add("Location", 120);
+            ActiveView = new SchedulerViewBase(this);
+        }
+
+        public event EventHandler ActiveViewChanged;
+
+        public SchedulerViewBase ActiveView { get; private set; }
+        public TimeOfDayInterval WorkTime { get; set; }
+        public AppearanceObject AppearanceDayHeader { get; } = new AppearanceObject();
+
+        public SchedulerViewType ActiveViewType
+        {
+            get { return viewType; }
+            set { if (viewType == value) return; viewType = value; Fill(); ActiveViewChanged?.Invoke(this, EventArgs.Empty); }
+        }
+
+        public DateTime Start { get { return start; } set { start = value.Date; Fill(); } }
+
+        public SchedulerStorage Storage
+        {
+            get { return storage; }
+            set
+            {
+                if (storage != null) { storage.AppointmentsInserted -= Refill; storage.AppointmentsChanged -= Refill; storage.AppointmentsDeleted -= Refill; }
+                storage = value;
+                if (storage != null) { storage.AppointmentsInserted += Refill; storage.AppointmentsChanged += Refill; storage.AppointmentsDeleted += Refill; }
+                Fill();
+            }
+        }
+
+        public void GoToToday() { Start = DateTime.Today; }
+
+        private void Refill(object sender, PersistentObjectsEventArgs e) { Fill(); }
+
+        private void Fill()
+        {
+            Items.Clear();
+            if (storage == null) return;
+            DateTime from = start, to;
+            switch (viewType)
+            {
+                case SchedulerViewType.Day: to = from.AddDays(1); break;
+                case SchedulerViewType.WorkWeek: to = from.AddDays(5); break;
+                case SchedulerViewType.Month: to = from.AddMonths(1); break;
+                case SchedulerViewType.Timeline: to = from.AddDays(14); break;
+                default: to = from.AddDays(7); break;
+            }
+            foreach (Appointment a in storage.Appointments)
+            {
+                if (a.End < from || a.Start >= to) continue;
+                var item = new ListViewItem(new[] { a.Start.ToString("g"), a.End.ToString("g"), a.Subject, a.Location }) { Tag = a };
+                Items.Add(item);
+            }
+        }
+    }
+}

@@ -1,0 +1,10 @@
+// Stand-in for DevExpress.XtraTreeList.TreeListOptionsBehavior (DevExpress.XtraTreeList): stored.
+namespace DevExpress.XtraTreeList
+{
+    public class TreeListOptionsBehavior
+    {
+        public bool Editable { get; set; } = true;
+        public bool PopulateServiceColumns { get; set; }
+        public bool ResizeNodes { get; set; } = true;
+    }
+}

@@ -1,0 +1,8 @@
+// Stand-in for DevExpress.XtraTreeList.TreeListOptionsPrint (DevExpress.XtraTreeList): stored.
+namespace DevExpress.XtraTreeList
+{
+    public class TreeListOptionsPrint
+    {
+        public bool PrintTreeButtons { get; set; } = true;
+    }
+}

@@ -1,0 +1,17 @@
+// Stand-in for DevExpress.XtraTreeList.TreeListOptionsView (DevExpress.XtraTreeList): whether
+// nodes show check boxes.
+namespace DevExpress.XtraTreeList
+{
+    public class TreeListOptionsView
+    {
+        private readonly TreeList owner;
+        private bool showCheckBoxes;
+        internal TreeListOptionsView(TreeList owner) { this.owner = owner; }
+
+        public bool ShowCheckBoxes
+        {
+            get { return showCheckBoxes; }
+            set { showCheckBoxes = value; if (owner != null) owner.CheckBoxes = value; }
+        }
+    }
+}
