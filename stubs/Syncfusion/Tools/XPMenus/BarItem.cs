@@ -1,0 +1,18 @@
+// Stand-in for Syncfusion.Windows.Forms.Tools.XPMenus.BarItem (Syncfusion.Tools): a command
+// item with its text and Click event.
+using System;
+using System.ComponentModel;
+
+namespace Syncfusion.Windows.Forms.Tools.XPMenus
+{
+    public class BarItem : Component
+    {
+        public string Text { get; set; } = "";
+        public bool BeginGroup { get; set; }
+        public bool Enabled { get; set; } = true;
+
+        public event EventHandler Click;
+
+        public void PerformClick() { Click?.Invoke(this, EventArgs.Empty); }
+    }
+}
