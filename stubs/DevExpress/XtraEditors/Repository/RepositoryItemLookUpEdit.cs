@@ -5,7 +5,7 @@ using DevExpress.XtraEditors.Controls;
 
 namespace DevExpress.XtraEditors.Repository
 {
-    public class RepositoryItemLookUpEdit : RepositoryItemTextEdit
+    public class RepositoryItemLookUpEdit : RepositoryItemButtonEdit
     {
         private object dataSource;
         private string displayMember = "", valueMember = "";
@@ -22,9 +22,9 @@ namespace DevExpress.XtraEditors.Repository
         public bool ShowHeader { get; set; } = true;
         public bool ShowFooter { get; set; } = true;
         public int PopupWidth { get; set; }
-        public TextEditStyles TextEditStyle { get; set; }
         public bool ImmediatePopup { get; set; }
         public bool AutoExpandAllNodes { get; set; }
+        public int SortColumnIndex { get; set; }
 
         /// <summary>The value of field fieldName in row rowIndex of the data source.</summary>
         public object GetDataSourceValue(string fieldName, int rowIndex)
