@@ -77,7 +77,7 @@ Public Class WIHelper
     Public Shared Function DetectAndRepair(ByVal productCode As String) As Boolean
     End Function
 
-    Public Shared Function GetFeatures(ByVal productCode As String) As Collections.Specialized.StringCollection
+    Public Shared Function GetFeatures(ByVal productCode As String) As System.Collections.Specialized.StringCollection
     End Function
 
     Public Shared Function ProvideComponent(ByVal productCode As String, ByVal featureName As String, ByVal compID As String) As String

@@ -204,7 +204,7 @@ Public Class frmPayrollGallery
         Return WINDOW_ID.PAYROLL_GALLERY
     End Function
 
-    Private Sub grd_ItemClicked(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.Grid.RowClickEventArgs)
+    Private Sub grd_ItemClicked(ByVal sender As Object, ByVal e As RowClickEventArgs)
         selectedRow = e.Row
     End Sub
 

@@ -15,6 +15,10 @@ Public Interface IWizardPage
     Function NextPage() As String
     Function PreviousPage() As String
     Sub OnActivate()
+    ''' <summary>The control the wizard docks in its body to show the page.</summary>
+    ReadOnly Property PageControl() As System.Windows.Forms.Control
+    ''' <summary>Hands the page the wizard that shows it.</summary>
+    Sub Initialize(ByVal controller As IWizardController)
 
 End Interface
 

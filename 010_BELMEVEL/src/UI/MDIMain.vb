@@ -692,7 +692,7 @@ eh:
         Call WinForm.OpenHelpTaskPane(Me.bbiTaskPaneHelp.Checked)
     End Sub
 
-    Private Sub BELMEVELApplication_OnAboutForm(ByVal source As Object, ByVal e As System.EventArgs) Handles BELMEVELApplication.OnAboutForm
+    Private Sub BELMEVELApplication_OnAboutForm(ByVal source As Object, ByVal e As System.EventArgs)
         If Application.OpenForms.Item(CForm_ProductInfoForm) Is Nothing Then
         Else
             Application.OpenForms.Item(CForm_ProductInfoForm).Activate()

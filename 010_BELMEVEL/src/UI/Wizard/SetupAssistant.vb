@@ -294,7 +294,7 @@ Friend Class SetupAssistant
 #End Region
 
 #Region "ButtonStateEnable"
-    Public Sub ButtonStateEnable(ByVal bBack As Boolean, ByVal bNext As Boolean)
+    Public Sub ButtonStateEnable(ByVal bBack As Boolean, ByVal bNext As Boolean) Implements IWizardController.ButtonStateEnable
         Me.ButtonBack.Enabled = bBack
         Me.ButtonNext.Enabled = bNext
     End Sub
@@ -302,7 +302,7 @@ Friend Class SetupAssistant
 #End Region
 
 #Region "ButtonStateVisible"
-    Public Sub ButtonStateVisible(ByVal bBack As Boolean, ByVal bNext As Boolean)
+    Public Sub ButtonStateVisible(ByVal bBack As Boolean, ByVal bNext As Boolean) Implements IWizardController.ButtonStateVisible
         Me.ButtonBack.Visible = bBack
         Me.ButtonNext.Visible = bNext
     End Sub

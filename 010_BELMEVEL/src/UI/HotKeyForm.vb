@@ -1,0 +1,27 @@
+Namespace UI
+    ''' <summary>
+    ''' A form that owns application hot keys: a registered key pressed anywhere in the form or
+    ''' its MDI children raises HotKeyPressed instead of reaching the focused control.
+    ''' </summary>
+    Public Class HotKeyForm
+        Inherits Form
+
+        Private ReadOnly mHotKeys As New List(Of HotKey)
+
+        Public Event HotKeyPressed(ByVal sender As Object, ByVal e As Resources.HotKeyPressedEventArgs)
+
+        Public Sub RegisterHotKey(ByVal key As HotKey)
+            mHotKeys.Add(key)
+        End Sub
+
+        Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
+            For Each k As HotKey In mHotKeys
+                If k.Enabled AndAlso k.KeyData = keyData Then
+                    RaiseEvent HotKeyPressed(Me, New Resources.HotKeyPressedEventArgs(k))
+                    Return True
+                End If
+            Next
+            Return MyBase.ProcessCmdKey(msg, keyData)
+        End Function
+    End Class
+End Namespace
