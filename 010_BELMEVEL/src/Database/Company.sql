@@ -1,0 +1,632 @@
+-- Company.sql: the schema of a company database, run once by the setup assistant
+-- (SetupAssistant.CreateNewCompanySQLServer) on the new, empty database. Batches are
+-- separated by lines holding only GO. Each table carries the columns the program's own SQL,
+-- data classes and screens read and write; the comment above each names its users.
+-- Plain T-SQL: it runs on SQL Server and on the database stand-in (stubs/SqlServer).
+
+-- ===================================================================================
+-- Login and users (004 DlgLogin, CompanyAccount.IsOwner / HasOnlyOneUserAndWithoutPassward,
+-- CompanyCollection.OpenCompany). Username and Password hold cPublic.Encrypt of the text.
+-- UserID 0 is the company's owner (the administrator the setup assistant creates).
+-- Authentication is 1 when the user has a password; UserPassword likewise.
+-- ===================================================================================
+CREATE TABLE Users (
+    UserID int NOT NULL PRIMARY KEY,
+    Username nvarchar(255) NOT NULL,
+    Password nvarchar(255) NULL,
+    FullName nvarchar(100) NULL,
+    Admin int NOT NULL DEFAULT 0,
+    Authentication int NOT NULL DEFAULT 0,
+    UserPassword int NOT NULL DEFAULT 0
+)
+GO
+
+-- Who is logged in to the company, and from which computer (DlgLogin single-session check).
+CREATE TABLE tblActiveUsers (
+    UserID int NOT NULL,
+    HostName nvarchar(100) NULL,
+    LoginTime datetime NULL
+)
+GO
+
+-- Users of the security set-up help (SetupAssistant.DeleteSecurityUsersFromUserTable).
+CREATE TABLE User_Help (
+    UserID int NULL,
+    Username nvarchar(255) NULL
+)
+GO
+
+-- ===================================================================================
+-- Security (004 CompanyAccount.LoadSecurityDetailsDataTable, CRA4 security engine;
+-- Form1 adapters for Features and SecurityDetails).
+-- ===================================================================================
+CREATE TABLE gemSecurity (
+    WindowID nvarchar(50) NOT NULL PRIMARY KEY,
+    WindowText nvarchar(255) NULL,
+    ParentWindowID nvarchar(50) NULL,
+    SecurityLevel int NOT NULL DEFAULT 0,
+    WindowDescription nvarchar(255) NULL
+)
+GO
+
+CREATE TABLE Features (
+    FeatureID bigint NOT NULL PRIMARY KEY,
+    Caption nvarchar(50) NULL,
+    ImageIndex bigint NULL,
+    ProductID bigint NULL,
+    [Desc] nvarchar(50) NULL
+)
+GO
+
+CREATE TABLE SecurityDetails (
+    SecID bigint NOT NULL PRIMARY KEY,
+    FeatureID bigint NULL,
+    ProductID bigint NULL
+)
+GO
+
+-- ===================================================================================
+-- Company details and features: one row (004 LoadFeaturesDetails/SaveFeaturesDetails,
+-- GetCompName, GetCompAddLn1..3 read Name and the lines of MailingAddress). One column per
+-- FeaturesType property; enums are stored as their numbers.
+-- ===================================================================================
+CREATE TABLE CompanyFeatures (
+    [AcceptSupplementryDetails] bit NOT NULL DEFAULT 0,
+    [ActivateInterestCalculation] bit NOT NULL DEFAULT 0,
+    [AddNotesForLedgerAccounts] bit NOT NULL DEFAULT 0,
+    [Allow0ValuedEntriesInVouchers] bit NOT NULL DEFAULT 0,
+    [AllowAdvancedEntriesInAccountsMasters] bit NOT NULL DEFAULT 0,
+    [AllowAdvancedEntriesInInventoryMasters] bit NOT NULL DEFAULT 0,
+    [AllowAliasesAlongWithNames] bit NOT NULL DEFAULT 0,
+    [AllowCashAccountsInJournals] bit NOT NULL DEFAULT 0,
+    [AllowComponentListDetailsBillOfMaterials] bit NOT NULL DEFAULT 0,
+    [AllowExpencesFixedAssetsInPurchaseVouchers] bit NOT NULL DEFAULT 0,
+    [AllowIncomeAccountsInSalesVouchers] bit NOT NULL DEFAULT 0,
+    [AllowInvoicing] bit NOT NULL DEFAULT 0,
+    [AllowModificationOfAllFieldsDuringEntry] bit NOT NULL DEFAULT 0,
+    [AllowMultiCurrency] bit NOT NULL DEFAULT 0,
+    [AllowPurchaseOrderProcessing] bit NOT NULL DEFAULT 0,
+    [AllowSalesOrderProcessing] bit NOT NULL DEFAULT 0,
+    [AllowSeparateBuyerAndConsigneeNames] bit NOT NULL DEFAULT 0,
+    [AllowStdRatesforStockItems] bit NOT NULL DEFAULT 0,
+    [BooksBeginningFrom] datetime NULL,
+    [CalculateTaxOnCurrentSubTotal] bit NOT NULL DEFAULT 0,
+    [CompleteAcctgAllocationInOrderDelyNote] bit NOT NULL DEFAULT 0,
+    [CurrencySymbol] nvarchar(255) NULL,
+    [EnterPurchasesInInvoiceFormat] bit NOT NULL DEFAULT 0,
+    [FinancialYearFrom] datetime NULL,
+    [forNonTradingAcsAlso] bit NOT NULL DEFAULT 0,
+    [HonorExpiryDatesUsageForBathches] bit NOT NULL DEFAULT 0,
+    [ID] bit NOT NULL DEFAULT 0,
+    [IncomeExpenseStmtInsteadOfPL] bit NOT NULL DEFAULT 0,
+    [IntegrateAccountsAndInventory] bit NOT NULL DEFAULT 0,
+    [IsAccountsOn] bit NOT NULL DEFAULT 0,
+    [IsInventoryOn] bit NOT NULL DEFAULT 0,
+    [ISSTNumber] nvarchar(255) NULL,
+    [ITNumber] nvarchar(255) NULL,
+    [LastVoucherEntryDate] datetime NULL,
+    [LSTNumber] nvarchar(255) NULL,
+    [MailingAddress] nvarchar(1000) NULL,
+    [MailingName] nvarchar(255) NULL,
+    [MaintainBatchwiseDetails] bit NOT NULL DEFAULT 0,
+    [MaintainBillwiseDetails] bit NOT NULL DEFAULT 0,
+    [MaintainBudgetsandControls] bit NOT NULL DEFAULT 0,
+    [MaintainCostCentres] bit NOT NULL DEFAULT 0,
+    [MaintainMultipleGodowns] bit NOT NULL DEFAULT 0,
+    [MaintainStockCategories] bit NOT NULL DEFAULT 0,
+    [moreThanOneCostCategory] bit NOT NULL DEFAULT 0,
+    [Name] nvarchar(255) NULL,
+    [PreAllocateBillsForPaymentReceipt] bit NOT NULL DEFAULT 0,
+    [SeparateDiscountColumnOnInvoices] bit NOT NULL DEFAULT 0,
+    [SetExpiryDatesForBatches] bit NOT NULL DEFAULT 0,
+    [SetModifyOtherCompanyFeatures] bit NOT NULL DEFAULT 0,
+    [ShowBalancesAsOnVoucherDate] bit NOT NULL DEFAULT 0,
+    [ShowBatchwiseDetails] bit NOT NULL DEFAULT 0,
+    [ShowBillwiseDetails] bit NOT NULL DEFAULT 0,
+    [ShowCostCentreDetails] bit NOT NULL DEFAULT 0,
+    [ShowGodownwiseDetails] bit NOT NULL DEFAULT 0,
+    [ShowInventoryDetails] bit NOT NULL DEFAULT 0,
+    [ShowLedgerCurrentBalances] bit NOT NULL DEFAULT 0,
+    [ShowTableOfBillDetailsForSelection] bit NOT NULL DEFAULT 0,
+    [ShowTurnoverAchievedWithCustomer] bit NOT NULL DEFAULT 0,
+    [SkipDateFieldInCreateModeFasterEntry] bit NOT NULL DEFAULT 0,
+    [SpecifyDefaultLedgerAllocationForInvoicing] bit NOT NULL DEFAULT 0,
+    [SpecifyExportShippingDetails] bit NOT NULL DEFAULT 0,
+    [SpecifyMarksNosContainerNo] bit NOT NULL DEFAULT 0,
+    [SpecifyNoAndKindOfPackages] bit NOT NULL DEFAULT 0,
+    [TrackAdditionalCostsOfPurchase] bit NOT NULL DEFAULT 0,
+    [UID] nvarchar(255) NULL,
+    [UseAddlDescriptionsForItemName] bit NOT NULL DEFAULT 0,
+    [UseAddressesForGodowns] bit NOT NULL DEFAULT 0,
+    [UseAddressesForLedgerAccounts] bit NOT NULL DEFAULT 0,
+    [UseAlternateUintsForStockItems] bit NOT NULL DEFAULT 0,
+    [useAvancedParameters] bit NOT NULL DEFAULT 0,
+    [UseCommonLedgerAcForItemAllocation] bit NOT NULL DEFAULT 0,
+    [UseCrDrInsteadOfToByDuringEntry] bit NOT NULL DEFAULT 0,
+    [UseDebitCreditNotes] bit NOT NULL DEFAULT 0,
+    [UseDefaultsForBillAllocations] bit NOT NULL DEFAULT 0,
+    [UseDescriptionforStockItems] bit NOT NULL DEFAULT 0,
+    [UseDifferentActualBilledQty] bit NOT NULL DEFAULT 0,
+    [UseExciseFormat] bit NOT NULL DEFAULT 0,
+    [UseInvoiceModeForCreditNotes] bit NOT NULL DEFAULT 0,
+    [UseInvoiceModeForDebitNotes] bit NOT NULL DEFAULT 0,
+    [UsePartNumbersforStockItems] bit NOT NULL DEFAULT 0,
+    [UsePaymentReceiptAsContra] bit NOT NULL DEFAULT 0,
+    [UsePreDefinedCostCenterAllocationsDuringEntry] bit NOT NULL DEFAULT 0,
+    [UseRefNumberInStockJournal] bit NOT NULL DEFAULT 0,
+    [UseRejectionNotes] bit NOT NULL DEFAULT 0,
+    [UseRemarksForStockItems] bit NOT NULL DEFAULT 0,
+    [UseRevJournalsOptionalVouchers] bit NOT NULL DEFAULT 0,
+    [UseSecurityControl] bit NOT NULL DEFAULT 0,
+    [UseSingleEntryModeForPymtRcptContra] bit NOT NULL DEFAULT 0,
+    [UseTrackingNumbers] bit NOT NULL DEFAULT 0,
+    [WarnOnNegativeCashBalances] bit NOT NULL DEFAULT 0,
+    [WarnOnNegativeStockBalances] bit NOT NULL DEFAULT 0,
+    [IsTDSEnabled] bit NOT NULL DEFAULT 0,
+    [Email] nvarchar(255) NULL,
+    [City] nvarchar(255) NULL,
+    [Telephone] nvarchar(255) NULL,
+    [Pincode] nvarchar(255) NULL,
+    [Fax] nvarchar(255) NULL,
+    [ExciseCode] nvarchar(255) NULL,
+    [ExciseRange] nvarchar(255) NULL,
+    [ExciseRangeAddress] nvarchar(255) NULL,
+    [ExciseRangeName] nvarchar(255) NULL,
+    [ExciseDivision] nvarchar(255) NULL,
+    [ExciseDivisionAddress] nvarchar(255) NULL,
+    [ExciseDivisionName] nvarchar(255) NULL,
+    [ExciseCommissionerate] nvarchar(255) NULL,
+    [UseAccounttingTerminology] int NOT NULL DEFAULT 0,
+    [StateCode] int NOT NULL DEFAULT 0,
+    [UseIndianVAT] bit NOT NULL DEFAULT 0,
+    [AllowSelectionOfVAT_TAXClassDuringEntry] bit NOT NULL DEFAULT 0,
+    [WarnOnMismatchInVATRates] bit NOT NULL DEFAULT 0,
+    [VATApplicableFrom] datetime NULL,
+    [VATTinNumber] nvarchar(255) NULL,
+    [CalculateVATonMRP] bit NOT NULL DEFAULT 0,
+    [EnableServiceTax] bit NOT NULL DEFAULT 0,
+    [ActivateE1orE2Transaction] bit NOT NULL DEFAULT 0,
+    [IsTCSApplicable] bit NOT NULL DEFAULT 0,
+    [UseCostCentreForJobCosting] bit NOT NULL DEFAULT 0,
+    [ShowForexGainLossAsOnVoucherDate] bit NOT NULL DEFAULT 0,
+    [FinancialYearTo] datetime NULL,
+    [TrackSerialNumbers] bit NOT NULL DEFAULT 0,
+    [Country] int NOT NULL DEFAULT 0,
+    [ShowClosingQtyWithStockItem] bit NOT NULL DEFAULT 0,
+    [UseMultiplePriceLevels] bit NOT NULL DEFAULT 0,
+    [MaintainCommission] bit NOT NULL DEFAULT 0,
+    [EnableExcise] bit NOT NULL DEFAULT 0,
+    [EnableFBT] bit NOT NULL DEFAULT 0,
+    [AllowSelectionOfFBTCategoryDuringEntry] bit NOT NULL DEFAULT 0,
+    [EnableProjectAccounting] bit NOT NULL DEFAULT 0,
+    [RestrictNegativeStockEntry] bit NOT NULL DEFAULT 0,
+    [BusinessType] int NOT NULL DEFAULT 0,
+    [EnableExciseManufacturing] bit NOT NULL DEFAULT 0,
+    [ExciseCommissionerateCode] nvarchar(255) NULL,
+    [ExciseCRegNo] nvarchar(255) NULL,
+    [ExciseBankName] nvarchar(255) NULL,
+    [ExciseBranch] nvarchar(255) NULL,
+    [ExciseBranchCode] nvarchar(255) NULL,
+    [ExciseState] nvarchar(255) NULL,
+    [ExciseAuthorisedSign] nvarchar(255) NULL,
+    [ExciseSignInitials] nvarchar(255) NULL,
+    [ExciseApplicableLimit] decimal(18,4) NOT NULL DEFAULT 0,
+    [ExcisePLANo] nvarchar(255) NULL,
+    [ExciseCommissionerateAddress] nvarchar(255) NULL,
+    [EnableManufacturing] bit NOT NULL DEFAULT 0,
+    [EnablePOS] bit NOT NULL DEFAULT 0,
+    [EnablePayRoll] bit NOT NULL DEFAULT 0,
+    [AllowModificationOfRateInProcessJournal] bit NOT NULL DEFAULT 0,
+    [UsePostDatedVouchers] bit NOT NULL DEFAULT 0,
+    [UseFiscalYear] bit NOT NULL DEFAULT 0,
+    [EnableLCManagement] bit NOT NULL DEFAULT 0,
+    [State] nvarchar(255) NULL
+)
+GO
+
+INSERT INTO CompanyFeatures (Name) VALUES ('')
+GO
+
+-- Settings kept as XML in one row (004 SaveConfiguration/LoadConfiguration: ExciseType,
+-- TDSType through LiveObject.Save/Load("CompanyConfiguration", field)).
+CREATE TABLE CompanyConfiguration (
+    ExciseDetails ntext NULL,
+    TDSDetails ntext NULL
+)
+GO
+
+-- Company string settings (004 StringSettings).
+CREATE TABLE CompanyStringSettings (
+    SettingName nvarchar(100) NOT NULL PRIMARY KEY,
+    SettingValue nvarchar(1000) NULL
+)
+GO
+
+-- Set-up values by name (013 ItemAttribute: value of changewhat 'Trackbatches').
+CREATE TABLE setupvalues (
+    changewhat nvarchar(100) NOT NULL PRIMARY KEY,
+    value nvarchar(255) NULL
+)
+GO
+
+-- Fiscal (accounting) periods (004 FiscalPeriod lookup; 010 frmPage3's period grid).
+CREATE TABLE tblAccountingPeriods (
+    AccountingPeriodID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    FiscalPeriodID int NOT NULL,
+    FiscalPeriod nvarchar(100) NULL,
+    StartDate datetime NULL,
+    EndDate datetime NULL
+)
+GO
+
+-- Tables whose structure changed, for the database upgrade (004 VersionDetails).
+CREATE TABLE tblVersionDetail (
+    TableName nvarchar(128) NOT NULL,
+    Version nvarchar(50) NULL
+)
+GO
+
+-- ===================================================================================
+-- Statutory details (004 TCSDetails, TDSDetails, ServiceTaxDetails): one row each, loaded
+-- with SELECT and saved through the usp_Modify* procedures.
+-- ===================================================================================
+CREATE TABLE AdditionalInfoTCS (
+    TAN nvarchar(50) NULL,
+    IncomeTaxCircle nvarchar(100) NULL,
+    CollectorType nvarchar(50) NULL,
+    NameofPerson nvarchar(100) NULL,
+    Designation nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE AdditionalInfoTDS (
+    TAN nvarchar(50) NULL,
+    IncomeTaxCircle nvarchar(100) NULL,
+    CollectorType nvarchar(50) NULL,
+    NameofPerson nvarchar(100) NULL,
+    Designation nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE AdditionalInfo (
+    RegistrationNo nvarchar(50) NULL,
+    RegistrationDate datetime NULL,
+    AssessableCode nvarchar(50) NULL,
+    TypeofOrganisation nvarchar(100) NULL,
+    ServiceCategoryName nvarchar(100) NULL,
+    CreditAdjustment decimal(18,2) NULL,
+    DivisionCode nvarchar(50) NULL,
+    DivisionName nvarchar(100) NULL,
+    RangeCode nvarchar(50) NULL,
+    RangeName nvarchar(100) NULL,
+    CommissionarateCode nvarchar(50) NULL,
+    CommissionarateName nvarchar(100) NULL,
+    BankCode nvarchar(50) NULL,
+    BankName nvarchar(100) NULL,
+    BankAddress nvarchar(255) NULL
+)
+GO
+
+CREATE PROCEDURE usp_ModifyAdditionalInfoTCS
+    @tan nvarchar(50), @IncomeTaxCircle nvarchar(100), @CollectorType nvarchar(50),
+    @NameofPerson nvarchar(100), @Designation nvarchar(100)
+AS
+BEGIN
+    DELETE FROM AdditionalInfoTCS
+    INSERT INTO AdditionalInfoTCS (TAN, IncomeTaxCircle, CollectorType, NameofPerson, Designation)
+    VALUES (@tan, @IncomeTaxCircle, @CollectorType, @NameofPerson, @Designation)
+END
+GO
+
+CREATE PROCEDURE usp_ModifyAdditionalInfoTDS
+    @tan nvarchar(50), @IncomeTaxCircle nvarchar(100), @CollectorType nvarchar(50),
+    @NameofPerson nvarchar(100), @Designation nvarchar(100)
+AS
+BEGIN
+    DELETE FROM AdditionalInfoTDS
+    INSERT INTO AdditionalInfoTDS (TAN, IncomeTaxCircle, CollectorType, NameofPerson, Designation)
+    VALUES (@tan, @IncomeTaxCircle, @CollectorType, @NameofPerson, @Designation)
+END
+GO
+
+-- ServiceTaxDetails.Load runs this with its current values and reads no result.
+CREATE PROCEDURE usp_AdditionalInfo
+    @RegistrationNo nvarchar(50), @RegistrationDate datetime, @AssessableCode nvarchar(50),
+    @TypeofOrganisation nvarchar(100), @ServiceCategoryName nvarchar(100), @CreditAdjustment decimal(18,2),
+    @DivisionCode nvarchar(50), @DivisionName nvarchar(100), @RangeCode nvarchar(50), @RangeName nvarchar(100),
+    @CommissionarateCode nvarchar(50), @CommissionarateName nvarchar(100),
+    @BankCode nvarchar(50), @BankName nvarchar(100), @BankAddress nvarchar(255)
+AS
+BEGIN
+    SELECT * FROM AdditionalInfo
+END
+GO
+
+CREATE PROCEDURE usp_ModifyAdditionalInfo
+    @RegistrationNo nvarchar(50), @RegistrationDate datetime, @AssessableCode nvarchar(50),
+    @TypeofOrganisation nvarchar(100), @ServiceCategoryName nvarchar(100), @CreditAdjustment decimal(18,2),
+    @DivisionCode nvarchar(50), @DivisionName nvarchar(100), @RangeCode nvarchar(50), @RangeName nvarchar(100),
+    @CommissionarateCode nvarchar(50), @CommissionarateName nvarchar(100),
+    @BankCode nvarchar(50), @BankName nvarchar(100), @BankAddress nvarchar(255)
+AS
+BEGIN
+    DELETE FROM AdditionalInfo
+    INSERT INTO AdditionalInfo (RegistrationNo, RegistrationDate, AssessableCode, TypeofOrganisation,
+        ServiceCategoryName, CreditAdjustment, DivisionCode, DivisionName, RangeCode, RangeName,
+        CommissionarateCode, CommissionarateName, BankCode, BankName, BankAddress)
+    VALUES (@RegistrationNo, @RegistrationDate, @AssessableCode, @TypeofOrganisation,
+        @ServiceCategoryName, @CreditAdjustment, @DivisionCode, @DivisionName, @RangeCode, @RangeName,
+        @CommissionarateCode, @CommissionarateName, @BankCode, @BankName, @BankAddress)
+END
+GO
+
+-- ===================================================================================
+-- Currencies and stored values (010 SetupAssistant.UpdateCurrencyTable; 013 CurrencyParser,
+-- frmLCIndentInformation, EditCurrency).
+-- ===================================================================================
+CREATE TABLE ValueData (
+    ApplicationId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Category nvarchar(100) NULL,
+    Data nvarchar(255) NULL
+)
+GO
+
+CREATE TABLE Master_Currency (
+    CC_ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Currency_Name nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE tblCurrency (
+    Currency_ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Currency_Name nvarchar(100) NULL,
+    Currency_NameVariation nvarchar(100) NULL,
+    SortOrder int NOT NULL DEFAULT 0,
+    iCurrencyId int NULL,
+    sCurrencyCode nvarchar(20) NULL,
+    sCurrencyName nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE tblCurrencyExchangeRate (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Exchange_Date datetime NULL,
+    OFC_ID int NULL,
+    Type_Of_Rate int NULL,
+    Currency_ID int NULL,
+    Rate decimal(18,6) NULL
+)
+GO
+
+-- Dates on which exchange rates change (013 frmRateOfExchange).
+CREATE TABLE tblEffectiveDateofChanges (
+    pkEffectiveDateID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    DateofChange datetime NULL
+)
+GO
+
+-- ===================================================================================
+-- Masters (013). Every master table has ID, Name and RemoteID (013 GeneralValidation:
+-- SELECT ID, name ... WHERE RemoteID; SELECT RemoteID ... WHERE name field); the other
+-- columns are those the screens' SQL names.
+-- ===================================================================================
+CREATE TABLE tblAccount (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, RemoteID nvarchar(50) NULL)
+GO
+CREATE TABLE tblAccountGroup (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, RemoteID nvarchar(50) NULL)
+GO
+CREATE TABLE tblBrand (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, RemoteID nvarchar(50) NULL)
+GO
+CREATE TABLE tblManufacturer (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, RemoteID nvarchar(50) NULL)
+GO
+CREATE TABLE tblGodown (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, RemoteID nvarchar(50) NULL)
+GO
+CREATE TABLE tblCostCentre (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, RemoteID nvarchar(50) NULL)
+GO
+CREATE TABLE tblCostCategory (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, RemoteID nvarchar(50) NULL)
+GO
+CREATE TABLE tblItemKey (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, RemoteID nvarchar(50) NULL)
+GO
+
+-- Stock items (013 GeneralValidation: units in use).
+CREATE TABLE tblStockItem (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Name nvarchar(255) NULL,
+    RemoteID nvarchar(50) NULL,
+    UnitID int NULL,
+    AlternateID int NULL
+)
+GO
+
+-- Ledger names for lists (013 Master.GetStockItemDataTable / ledger list).
+CREATE TABLE S_MST_LEDGER (
+    MNUMBER int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Lm_Name nvarchar(255) NULL
+)
+GO
+
+-- Ledgers as the stock category view reads them (013 StockCategory).
+CREATE TABLE LEDGER (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Name nvarchar(255) NULL,
+    RemoteID nvarchar(50) NULL
+)
+GO
+
+-- Account heads offered as default ledgers (013 frmDefaultLedgers).
+CREATE TABLE AcHead (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    NAME nvarchar(255) NULL
+)
+GO
+
+-- User-defined fields of the masters (013 Master / UDF).
+CREATE TABLE S_MST_UDF (
+    MT_PRIMARYID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    MT_TABLE nvarchar(100) NULL,
+    MT_FIELD nvarchar(100) NULL,
+    MT_CAPTION nvarchar(100) NULL,
+    MT_FIELDSIZE int NULL,
+    MT_FIELDDATATYPE nvarchar(50) NULL,
+    MT_DESCRIPTION nvarchar(255) NULL,
+    MT_DEFAULTVALUE nvarchar(255) NULL,
+    MT_VALUELIST nvarchar(1000) NULL,
+    MT_VALIDATESTRING nvarchar(255) NULL
+)
+GO
+
+-- Attached files (013 OLEObjectHelper).
+CREATE TABLE FileMaster (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    RemoteID nvarchar(50) NULL,
+    objReference image NULL
+)
+GO
+
+-- Price lists and their items (013 PriceListView, PriceListItemView, PriceLevelView).
+CREATE TABLE Price_List (
+    Price_List_ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Name nvarchar(255) NULL,
+    Remote_ID nvarchar(50) NULL,
+    Login_ID int NULL,
+    Date_Modified datetime NULL,
+    AlterID int NULL
+)
+GO
+
+CREATE TABLE Price_List_Item (
+    Price_List_Item_ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Price_List_ID int NULL,
+    Description nvarchar(255) NULL,
+    Login_ID int NULL,
+    Item_ID int NULL,
+    Unit_Price decimal(18,4) NULL,
+    Remote_ID nvarchar(50) NULL,
+    Date_Modified datetime NULL,
+    AlterID int NULL
+)
+GO
+
+CREATE TABLE PriceList (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Name nvarchar(255) NULL
+)
+GO
+
+-- Master views' tables by table and key (013 BaseView.New(table, key)).
+CREATE TABLE CreditLimit (CreditLimitID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL)
+GO
+CREATE TABLE CostCentre (CostCentreID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL)
+GO
+CREATE TABLE CostCategory (CostCategoryID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL)
+GO
+CREATE TABLE VoucherType (VoucherType_Id int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL)
+GO
+CREATE TABLE salespe (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, salesperson_name nvarchar(255) NULL)
+GO
+
+-- Stock item details kept per stock item (013 AdditionalCostOfManufacture,
+-- StockItemAttributeDetail, StockItemAttributeExciseDetail, StockItemExciseManufacturingDetail,
+-- StockItemSubstitute).
+CREATE TABLE StockItemAdditionalCostOfManufacture (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, StockItemID int NULL)
+GO
+CREATE TABLE StockItemAttributeDetail (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, StockItemAttributeID int NULL)
+GO
+CREATE TABLE StockItemAttributeExciseDetail (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, StockItemAttributeID int NULL)
+GO
+CREATE TABLE tblMFTrItemExcise (
+    MFtxItemID int NULL,
+    ItTxID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    ItTxTyOfDuID int NULL,
+    ItTxRatOfDu decimal(18,4) NULL,
+    ItTxMtCaID int NULL
+)
+GO
+CREATE TABLE tblMFTrItemSubstituteItem (
+    ItID int NOT NULL,
+    ItSbItID int NOT NULL
+)
+GO
+
+-- Machines (013 frmWorkCenter).
+CREATE TABLE Machine (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, mdl_code nvarchar(50) NULL)
+GO
+
+-- Scenarios and the primary voucher types they include or exclude (013 frmScenario).
+CREATE TABLE tblScenario (
+    PkScenarioID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Name nvarchar(255) NULL
+)
+GO
+CREATE TABLE tblPrimaryVoucherType (
+    PkPrimaryID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Primary_VoucherType nvarchar(100) NULL,
+    fkStatutoryID int NULL
+)
+GO
+CREATE TABLE tblScenario_Include (
+    pkPrimaryID int NULL,
+    fkPrimaryID int NULL,
+    fkScenarioID int NULL
+)
+GO
+CREATE TABLE tblScenario_Exclude (
+    pkPrimaryID int NULL,
+    fkPrimaryID int NULL,
+    fkScenarioID int NULL
+)
+GO
+
+-- Letters of credit: indent and its items, with units (013 frmLCIndentInformation).
+CREATE TABLE tblUnitOfMeasurements (
+    iUnitOfMeasureID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    sSymbol nvarchar(20) NULL
+)
+GO
+CREATE TABLE tblLCMaster (
+    iLCMasterId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    iUnitOfMeasureID int NULL
+)
+GO
+CREATE TABLE tblLCMasterDetail (
+    iLCMasterDetailId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    iLCMasterId int NULL,
+    iItemId int NULL,
+    iUnitOfMeasureID int NULL,
+    sItemDesc nvarchar(255) NULL,
+    dQty decimal(18,4) NULL,
+    dRate decimal(18,4) NULL,
+    dValue decimal(18,4) NULL
+)
+GO
+
+-- ===================================================================================
+-- Calendar appointments (010 frmCalendar, SchedulingDataSet) and stock valuation flags
+-- (004 DBQuery).
+-- ===================================================================================
+CREATE TABLE Scheduling (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    CarId int NULL,
+    UserId int NULL,
+    Status int NULL,
+    Subject nvarchar(255) NULL,
+    Description ntext NULL,
+    Label int NULL,
+    StartTime datetime NULL,
+    EndTime datetime NULL,
+    Location nvarchar(255) NULL,
+    AllDay bit NULL,
+    EventType int NULL,
+    RecurrenceInfo ntext NULL,
+    ReminderInfo ntext NULL
+)
+GO
+
+CREATE TABLE StockValuationInvalidation (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    RowGUID nvarchar(50) NULL,
+    StockItemID int NULL,
+    GodownID int NULL,
+    BatchName nvarchar(100) NULL,
+    InvalidationFlag int NOT NULL DEFAULT 0
+)
+GO
