@@ -333,10 +333,82 @@ Friend Class SetupAssistant
 
 #Region "CreateNewCompany"
     Private Function CreateNewCompanySQLServer() As Boolean
+        ' The database is named after the company: its letters and digits, any other character
+        ' as "_" ("Acme Traders" becomes Acme_Traders). It is created on the database server and
+        ' the schema script shipped with the program (Database\Company.sql, batches separated by
+        ' GO lines) is run on it; it then becomes the session's company database.
+        Dim sName As String = ""
+        If FeatureSet IsNot Nothing AndAlso FeatureSet.Name IsNot Nothing Then sName = FeatureSet.Name.Trim
+        Dim sDatabase As String = System.Text.RegularExpressions.Regex.Replace(sName, "[^A-Za-z0-9]", "_")
+        If sDatabase.Length = 0 Then Return False
+        Dim sScript As String = System.IO.Path.Combine(System.IO.Path.Combine(Application.StartupPath, "Database"), "Company.sql")
 
+        Try
+            Using cn As New System.Data.SqlClient.SqlConnection(SqlClientConnectionString("master"))
+                cn.Open()
+                Using cmd As New System.Data.SqlClient.SqlCommand("CREATE DATABASE [" & sDatabase & "]", cn)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+            Using cn As New System.Data.SqlClient.SqlConnection(SqlClientConnectionString(sDatabase))
+                cn.Open()
+                For Each sBatch As String In System.Text.RegularExpressions.Regex.Split(System.IO.File.ReadAllText(sScript), "^\s*GO\s*$", System.Text.RegularExpressions.RegexOptions.Multiline Or System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+                    If sBatch.Trim.Length > 0 Then
+                        Using cmd As New System.Data.SqlClient.SqlCommand(sBatch, cn)
+                            cmd.ExecuteNonQuery()
+                        End Using
+                    End If
+                Next
+            End Using
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return False
+        End Try
+
+        gCompany.Database = sDatabase
+        Return True
     End Function
 
     Private Function CreateNewCompany() As Boolean
+        ' Creates the company database, then stores what the pages collected: the company details
+        ' and features (one row), the fiscal periods (one period over the financial year when
+        ' the periods page kept none), the TCS, service tax and FBT details, and the owner
+        ' (UserID 0, user name Admin) with the password of the security page. The stored user
+        ' name and password are cPublic.Encrypt of the text, as DlgLogin looks them up.
+        If Not CreateNewCompanySQLServer() Then Return False
+
+        Dim sSecurity As String = "N"
+        Dim sPassword As String = ""
+        For Each c As Control In Me.pnlFill.Controls
+            If TypeOf c Is frmPageSecurity Then sSecurity = CStr(CType(c, frmPageSecurity).RadioGroup1.EditValue)
+            If TypeOf c Is frmPageSecurityPwd Then sPassword = CType(c, frmPageSecurityPwd).TextBox1.Text
+        Next
+        If sSecurity <> "Y" Then sPassword = ""
+
+        Try
+            SaveFeaturesDetails(CompKey(GetDatabase()), FeatureSet)
+
+            Const sPeriodSQL As String = "INSERT INTO tblAccountingPeriods (FiscalPeriodID, FiscalPeriod, StartDate, EndDate) VALUES (@p0, @p1, @p2, @p3)"
+            If SaveFiscalYearDetails IsNot Nothing AndAlso SaveFiscalYearDetails.Count > 0 Then
+                For i As Integer = 0 To SaveFiscalYearDetails.Count - 1
+                    With SaveFiscalYearDetails(i)
+                        cDBMisc.ExecSQLQuery(sPeriodSQL, i + 1, .FiscalYear, .StartDate, .EndDate)
+                    End With
+                Next
+            Else
+                cDBMisc.ExecSQLQuery(sPeriodSQL, 1, FeatureSet.FinancialYearFrom.Year & "-" & FeatureSet.FinancialYearTo.Year, FeatureSet.FinancialYearFrom, FeatureSet.FinancialYearTo)
+            End If
+
+            If SaveTCSDetails IsNot Nothing Then SaveTCSDetails.Save()
+            If SaveSTDetails IsNot Nothing Then SaveSTDetails.Save()
+            If SaveFBTDetails IsNot Nothing Then SaveFBTDetails.Save()
+
+            cDBMisc.ExecSQLQuery("INSERT INTO Users (UserID, Username, Password, FullName, Admin, Authentication, UserPassword) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6)", _
+                0, cPublic.Encrypt("Admin"), cPublic.Encrypt(sPassword), "Administrator", 1, If(sPassword.Length > 0, 1, 0), If(sPassword.Length > 0, 1, 0))
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return False
+        End Try
         Return True
     End Function
 
@@ -345,7 +417,11 @@ Friend Class SetupAssistant
 
 #Region "Do Some kind Of Easy initilaization For Easy Access"
     Private Sub PostCreateTasks()
-
+        ' The new company starts with no security help users, its summary currency set and its
+        ' voucher numbering table filled.
+        DeleteSecurityUsersFromUserTable()
+        UpdateCurrencyTable()
+        UpdateVoucherTypeRenumberTable()
     End Sub
 
 #End Region

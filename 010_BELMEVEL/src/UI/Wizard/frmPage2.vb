@@ -80,5 +80,35 @@ Friend Class frmPage2
             Me.lblState.Enabled = False
         End If
     End Sub
+
+    ''' <summary>
+    ''' Keeps the company details for the company to be created: name (also the mailing name),
+    ''' address lines, contact numbers, tax numbers and the VAT settings.
+    ''' </summary>
+    Public Overrides Sub SaveData()
+        If FeatureSet Is Nothing Then FeatureSet = New FeaturesType
+        With FeatureSet
+            .Name = Me.txtCompanyName.Text.Trim
+            .MailingName = .Name
+            .MailingAddress = Me.txtMailingAddress2.Text
+            .City = Me.txtCity.Text
+            .Pincode = Me.txtPincode.Text
+            .Telephone = Me.txtTelephone.Text
+            .Fax = Me.txtFax.Text
+            .Email = Me.txtEmail.Text
+            .ITNumber = Me.txtITNo.Text
+            .ISSTNumber = Me.txtCSTNo.Text
+            .LSTNumber = Me.txtLSTNo.Text
+            If [Enum].IsDefined(GetType(eCountry), Me.cboCountry.Text) Then
+                .Country = CType([Enum].Parse(GetType(eCountry), Me.cboCountry.Text), eCountry)
+            Else
+                .Country = eCountry.World
+            End If
+            .UseIndianVAT = Me.chkUseIndianVAT.Checked
+            .VATTinNumber = Me.txtVATTinNo.Text
+            .VATApplicableFrom = Me.dtApplicableFrom.DateTime
+            If Me.cboStateCode.Enabled AndAlso Me.cboStateCode.EditValue IsNot Nothing Then .StateCode = CInt(Me.cboStateCode.EditValue)
+        End With
+    End Sub
 End Class
 End Namespace

@@ -173,5 +173,17 @@ Partial Friend Class frmPage3 : Inherits BaseSAPage : Implements IWizardPage
         dtFinancial.EditValue = dtFinancialEndDate.EditValue
     End Sub
 
+    ''' <summary>
+    ''' Keeps the books' beginning (also the start of the financial year), the financial year's
+    ''' end and whether several periods are used.
+    ''' </summary>
+    Public Overrides Sub SaveData()
+        If FeatureSet Is Nothing Then FeatureSet = New FeaturesType
+        FeatureSet.BooksBeginningFrom = dtBooks.DateTime
+        FeatureSet.FinancialYearFrom = dtBooks.DateTime
+        FeatureSet.FinancialYearTo = dtFinancialEndDate.DateTime
+        FeatureSet.UseFiscalYear = chkMultiPeriod.Checked
+    End Sub
+
 End Class
 End Namespace

@@ -95,6 +95,36 @@ Namespace UI.Wizard
 
         End Sub
 
+        ''' <summary>
+        ''' Keeps the excise registration (CheckBox1) and excise manufacturing (CheckBox2) details.
+        ''' </summary>
+        Public Overrides Sub SaveData()
+            If FeatureSet Is Nothing Then FeatureSet = New FeaturesType
+            With FeatureSet
+                .EnableExcise = CheckBox1.Checked
+                .ExciseCode = TextBoxCodeNo.Text
+                .ExciseCRegNo = TextBoxCRegNo.Text
+                .ExciseRange = TextBoxRange.Text
+                .ExciseRangeName = TextBoxRangeName.Text
+                .ExciseRangeAddress = TextBoxRangeAddress.Text
+                .ExciseDivision = TextBoxDivision.Text
+                .ExciseDivisionName = TextBoxDivisionName.Text
+                .ExciseDivisionAddress = TextBoxDivisionAddress.Text
+                .ExciseCommissionerate = TextBoxCommissionerate.Text
+                .ExciseCommissionerateCode = TextBoxCommissionerateCode.Text
+                .ExciseCommissionerateAddress = TextBoxCommissionerateAddress.Text
+                .ExciseBankName = TextBoxBankName.Text
+                .ExciseBranch = TextBoxBranch.Text
+                .ExciseBranchCode = TextBoxBranchCode.Text
+                .ExciseState = TextBoxBranchState.Text
+                .EnableExciseManufacturing = CheckBox2.Checked
+                .ExcisePLANo = TextBoxPLANo.Text
+                .ExciseApplicableLimit = CDec(Val(TextBoxExciseApplLimit.Text))
+                .ExciseAuthorisedSign = TextBoxAuthorisedSign.Text
+                .ExciseSignInitials = TextBoxSignInitials.Text
+            End With
+        End Sub
+
     End Class
 
 End Namespace

@@ -28,7 +28,12 @@ Friend Class frmPageFBT
     End Sub
 
     Public Overrides Function ValidatePage() As Boolean
-
+        ' With FBT enabled, both the assessee type and category must be chosen.
+        If chkFBT.Checked AndAlso (cboAssesseeType.SelectedIndex < 0 OrElse cboAssesseeCategory.SelectedIndex < 0) Then
+            MessageBox.Show("Select the assessee type and category.", Me.GetPageTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return False
+        End If
+        Return True
     End Function
 
     ''' <summary>
@@ -45,6 +50,27 @@ Friend Class frmPageFBT
 
     Private Sub cboAssesseeType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the FBT details when FBT is enabled; the IDs are the positions in the lists, from 1.
+    ''' </summary>
+    Public Overrides Sub SaveData()
+        If FeatureSet Is Nothing Then FeatureSet = New FeaturesType
+        FeatureSet.EnableFBT = chkFBT.Checked
+        If Not chkFBT.Checked Then
+            SaveFBTDetails = Nothing
+            Return
+        End If
+        If SaveFBTDetails Is Nothing Then SaveFBTDetails = New FBTDetails
+        With SaveFBTDetails
+            .AssesseeType = cboAssesseeType.Text
+            .AssesseeTypeID = cboAssesseeType.SelectedIndex + 1
+            .AssesseeCategory = cboAssesseeCategory.Text
+            .AssesseeCategoryID = cboAssesseeCategory.SelectedIndex + 1
+            .IsPurchaseApplicable = chkIsSurchargeApplicable.Checked
+            .PanIncomeTaxNumber = txtTaxNumber.Text
+        End With
     End Sub
 End Class
 End Namespace

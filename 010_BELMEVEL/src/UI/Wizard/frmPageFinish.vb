@@ -36,7 +36,7 @@ Friend Class frmPageFinish
     End Function
 
     Public Overrides Function ValidatePage() As Boolean
-
+        Return True
     End Function
 
 End Class

@@ -33,7 +33,7 @@ Friend Class frmPageSecurity
     End Function
 
     Public Overrides Function ValidatePage() As Boolean
-
+        Return True
     End Function
 
 End Class

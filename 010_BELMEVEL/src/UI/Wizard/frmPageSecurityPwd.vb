@@ -33,7 +33,13 @@ Friend Class frmPageSecurityPwd
     End Function
 
     Public Overrides Function ValidatePage() As Boolean
-
+        ' The re-entered password must match the new one.
+        If TextBox1.Text <> TextBox2.Text Then
+            MessageBox.Show("The passwords do not match.", Me.GetPageTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            TextBox2.Focus()
+            Return False
+        End If
+        Return True
     End Function
 
 End Class

@@ -51,5 +51,25 @@ Friend Class frmPageTCSDetails
     Public Overrides Function ValidatePage() As Boolean
         Return True
     End Function
+
+    ''' <summary>
+    ''' Keeps the TCS details when the TCS Details box is checked.
+    ''' </summary>
+    Public Overrides Sub SaveData()
+        If FeatureSet Is Nothing Then FeatureSet = New FeaturesType
+        FeatureSet.IsTCSApplicable = chkTCS.Checked
+        If Not chkTCS.Checked Then
+            SaveTCSDetails = Nothing
+            Return
+        End If
+        If SaveTCSDetails Is Nothing Then SaveTCSDetails = New TCSDetails
+        With SaveTCSDetails
+            .TaxAssessmentNumber = txtTaxAssessmentNumber.Text
+            .IncomeTaxCircle = txtIncomeTaxCircle.Text
+            .CollectorType = cboCollectorType.Text
+            .NameOfPerson = txtPerson.Text
+            .Designation = txtDesignation.Text
+        End With
+    End Sub
 End Class
 End Namespace
