@@ -14,7 +14,7 @@ Public Module Resources
 
     ''' <summary>True when the machine has a working network connection.</summary>
     Public Function IsConnectedToInternet() As Boolean
-        Return Net.NetworkInformation.NetworkInterface.GetIsNetworkAvailable()
+        Return System.Net.NetworkInformation.NetworkInterface.GetIsNetworkAvailable()
     End Function
 
     ''' <summary>

@@ -128,5 +128,11 @@ Optional ByVal sSuffix As String = "", Optional ByVal bAddDrCr As Boolean = Fals
         Return FormatCurrency(Value, sSymbol, iDecimalPlaces, sSuffix, bAddDrCr, bSpaceBetweenAmountAndSymbol, bIsMillion)
     End Function
 
+    ''' <summary>The font of titles the program draws itself (group headers).</summary>
+    Public Shared ReadOnly FontSystemFontTitle As New Font("Tahoma", 8.25!, FontStyle.Bold)
+
+    ''' <summary>The string format of text the program draws itself: one line, cut with an ellipsis.</summary>
+    Public Shared ReadOnly gDIstringFormat As New StringFormat(StringFormatFlags.NoWrap) With {.Trimming = StringTrimming.EllipsisCharacter}
+
 End Class
 End Namespace

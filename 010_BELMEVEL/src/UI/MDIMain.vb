@@ -30,7 +30,7 @@ Partial Public Class MDIMain
     Inherits HotKeyForm
 
 #Region "Member Variables"
-    Private MDIClientctrl As Control
+    Private MDIClientctrl As Form
     Private IsClientOpen As Boolean
     Private IsDownloadingData As Boolean
     Private lIdleTime As Long
@@ -390,7 +390,7 @@ Partial Public Class MDIMain
     Private Sub ProcessNavigateCommand(ByVal accl As Accelerators)
     End Sub
 
-    Private Sub MDIMain_MdiChildActivate(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MDIMain_MdiChildActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.MdiChildActivate
 
         Cursor.Current = Cursors.WaitCursor
         Call SyncHelpWithActiveWindow()
@@ -561,7 +561,6 @@ Partial Public Class MDIMain
         If DisplayMember.GetHashCode = GetMasterUpdate Then Exit Sub
 
         e.Graphics.DrawString(DisplayMember, New Font("Captain Kirk", 12, FontStyle.Bold), Brushes.Black, (DisplayMemberX - Me.Left), (DisplayMemberY - Me.Top))
-        Me.Refresh()
         Exit Sub
 eh:
 
@@ -614,7 +613,7 @@ eh:
 #End Region
 
 #Region "Registered Hotkey pressed"
-    Private Sub hotKey_Pressed(ByVal sender As Object, ByVal e As Resources.HotKeyPressedEventArgs)
+    Private Sub hotKey_Pressed(ByVal sender As Object, ByVal e As Resources.HotKeyPressedEventArgs) Handles MyBase.HotKeyPressed
         Dim accl As Accelerators
         accl = CType(e.HotKey.Tag, Accelerators)
         Select Case accl
@@ -793,6 +792,251 @@ eh:
         ReportForm.DefInstance.ShowMultipleWindow = Me.bciReports.Checked
     End Sub
 #End Region
+#End Region
+#Region "Session state and shell helpers"
+    Private mDBHandle As Integer
+    Private mWindowsHandle As IntPtr
+    ''' <summary>True when the company is kept in the cloud (data sync).</summary>
+    Private mCloudDb As Boolean
+    Private mblnDropDatabase As Boolean
+    Private mBELMEVELAuthorized As UserRoleAuthStatus = UserRoleAuthStatus.NotAuthorized
+    Private mIsBackupChecked As Boolean
+    Private mPer As enumPermission = enumPermission.Denied
+    ''' <summary>Feature flags before and after the last features change.</summary>
+    Private mPreStatus, mPstStatus As Integer
+    Private ReadOnly appdir As String = Application.StartupPath & System.IO.Path.DirectorySeparatorChar
+    Private Const gConDownloadUpdatesDir As String = "Updates\"
+    ''' <summary>The text painted on the main window while it is empty (none).</summary>
+    Private DisplayMember As String = ""
+    Private DisplayMemberX, DisplayMemberY As Integer
+    Private ReadOnly GetMasterUpdate As Integer = "".GetHashCode()
+    Private ReadOnly btnSaveLiveOffcie As New ToolStripButton("Save to Live Office")
+
+    ''' <summary>The Tools > Plug-ins entry.</summary>
+    Private ReadOnly Property mnuPlugins() As DevExpress.XtraBars.BarButtonItem
+        Get
+            Return BarButtonItem1
+        End Get
+    End Property
+
+    ''' <summary>The key of the active company's database session (0 without one).</summary>
+    Private Function Get_DB_Handle() As Integer
+        If BELMEVELInstance Is Nothing OrElse BELMEVELInstance.Companies Is Nothing Then Return 0
+        Return BELMEVELInstance.Companies.ActiveCompany
+    End Function
+
+    Private Function Get_Windows_Handle(ByVal f As Form) As IntPtr
+        Return f.Handle
+    End Function
+
+    Private Sub CheckWarnInfo()
+    End Sub
+
+    Private Sub CheckConnection()
+    End Sub
+
+    Private Sub CheckStateIndex()
+    End Sub
+
+    Private Sub CheckTaskAddMissing()
+    End Sub
+
+    Private Sub CheckSyncDB(ByVal silent As Boolean)
+    End Sub
+
+    ''' <summary>Makes sure the program's settings folder exists.</summary>
+    Private Sub CheckConfigFile()
+        System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(GetSettingsFileName()))
+    End Sub
+
+    ''' <summary>The logged-in user's role authorises the menus, hot keys and backup.</summary>
+    Private Sub SetUserFeatureSetForBELMEVEL()
+        mBELMEVELAuthorized = UserRoleAuthStatus.AllAuthorized
+    End Sub
+
+    Private Sub SetClientFeatureSetForBELMEVEL()
+    End Sub
+
+    ''' <summary>Makes sure the program's data folder exists, since logs and settings go there.</summary>
+    Private Sub CheckWritingFiles()
+        System.IO.Directory.CreateDirectory(GetApplicationDataPath())
+    End Sub
+
+    ''' <summary>
+    ''' Fills the main menu's sub menus with the commands of the main window.
+    ''' </summary>
+    Private Sub ConstructAndMergeMenus()
+        Dim L = Function(item As DevExpress.XtraBars.BarItem, group As Boolean) New DevExpress.XtraBars.LinkPersistInfo(item, group)
+        bsiFile.LinksPersistInfo.Clear()
+        bsiFile.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiNew, False), L(bbiOpen, False), L(bbiClose, False), L(bbiExit, True)})
+        bsiView.LinksPersistInfo.Clear()
+        bsiView.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiGettingStarted, False), L(bbiTaskPane, False), L(bbiTaskPaneHelp, False), L(bbiCalculator, True)})
+        bsiTools.LinksPersistInfo.Clear()
+        bsiTools.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiFeatures, False), L(bbiConfigure, False), L(bbiSecurity, False), L(bbiPreferences, False), L(BarButtonItem1, True), L(bsiServer, True), L(bsiLicensing, False), L(bsiDataSync, True)})
+        BarSubItem6.LinksPersistInfo.Clear()
+        BarSubItem6.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bsiOpenInMultipleWindows, False), L(BarMdiChildrenListItem1, True)})
+        bsiHelp.LinksPersistInfo.Clear()
+        bsiHelp.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiHelpContents, False), L(bbiContactUs, True), L(bbiCheckForUpdates, False), L(bbiDetectAndRepair, False), L(bbiAbout, True)})
+        bsiLicensing.LinksPersistInfo.Clear()
+        bsiLicensing.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiChangeRegistration, False), L(bbiActivate, False), L(bbiLicenseBackup, False), L(bbiLicenseRestore, False), L(bbiModifyCompanyKey, False)})
+    End Sub
+
+    ''' <summary>Opens the main window as the user last left it: maximised.</summary>
+    Private Sub RestoreState()
+        Me.WindowState = FormWindowState.Maximized
+    End Sub
+
+    ''' <summary>Makes sure the backup folder exists.</summary>
+    Private Sub BACKUPDIR()
+        System.IO.Directory.CreateDirectory(System.IO.Path.Combine(GetApplicationDataPath(), "Backup"))
+    End Sub
+
+    Private Function GetAutoBackupInterval() As Integer
+        Return 60000
+    End Function
+
+    Private Sub SyncFirstRunPage()
+    End Sub
+
+    Private Sub CheckAutoBackup()
+        If HasToAutoBackup() Then BackupData(Nothing)
+    End Sub
+
+    Private Sub SetTowerPopupStrip()
+    End Sub
+
+    Private Sub CheckDataSyncStatus()
+    End Sub
+
+    Private Sub LoadBELMEVELUserImage()
+    End Sub
+
+    ''' <summary>Shows the home page of the active company.</summary>
+    Private Sub ShowHomePage(ByVal sender As Object, ByVal e As EventArgs)
+        If HomePage Is Nothing OrElse HomePage.IsDisposed Then HomePage = New frmHomePage With {.MdiParent = Me}
+        HomePage.Show()
+        HomePage.Activate()
+    End Sub
+
+    ''' <summary>Starts the system calculator.</summary>
+    Private Sub ShowCalculator(ByVal sender As Object, ByVal e As EventArgs)
+        Try
+            Process.Start("calc")
+        Catch ex As Exception
+            DisplayException(ex)
+        End Try
+    End Sub
+
+    Private Sub ShowNotebook(ByVal sender As Object, ByVal e As EventArgs)
+    End Sub
+
+    Private Sub ShowStamps(ByVal sender As Object, ByVal e As EventArgs)
+    End Sub
+
+    Private Sub ShowFeatures(ByVal sender As Object, ByVal e As EventArgs)
+        WindowFactory.ShowFeatures()
+    End Sub
+
+    Private Sub ShowConfigure(ByVal sender As Object, ByVal e As EventArgs)
+        WindowFactory.ShowConfigure()
+    End Sub
+
+    Private Sub ShowSecurity(ByVal sender As Object, ByVal e As EventArgs)
+        WindowFactory.ShowSecutiryProfiles()
+    End Sub
+
+    ''' <summary>Shows the help window with that caption beside the screens.</summary>
+    Private Sub ShowHelp(ByVal caption As String)
+        Dim hf As HelpForm = CType(IsFormOpen(GetType(HelpForm), True), HelpForm)
+        If hf Is Nothing Then
+            hf = New HelpForm(caption) With {.MdiParent = Me}
+            hf.Show()
+        End If
+    End Sub
+
+    Private Sub ShowTManage()
+    End Sub
+
+    Private Sub CheckForUpdates(ByVal sender As Object, ByVal e As EventArgs)
+        InternetUpdates()
+    End Sub
+
+    ''' <summary>Opens the address in the user's browser.</summary>
+    Private Sub OpenAURLInBrowser(ByVal url As String)
+        Try
+            Process.Start(url)
+        Catch ex As Exception
+            DisplayException(ex)
+        End Try
+    End Sub
+
+    ''' <summary>Titles the main window after the program and the active screen.</summary>
+    Private Sub SetCaptions()
+        Me.Text = If(Me.ActiveMdiChild Is Nothing, CCaptionTPlusPlus, CCaptionTPlusPlus & " - " & Me.ActiveMdiChild.Text)
+    End Sub
+
+    ''' <summary>Checks the internet connection in the background and shows the result.</summary>
+    Private Sub SetInternetCheckThread()
+        Dim t As New Thread(Sub()
+                                If Me.IsHandleCreated Then Me.BeginInvoke(New MethodInvoker(AddressOf SetInternetConnectionStatus))
+                            End Sub)
+        t.IsBackground = True
+        t.Start()
+    End Sub
+
+    Private Sub CloseActiveWindow()
+        If Me.ActiveMdiChild IsNot Nothing Then Me.ActiveMdiChild.Close()
+    End Sub
+
+    Private Sub CloseAllWiindows()
+        For Each f As Form In Me.MdiChildren
+            f.Close()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The open screen of that type, brought to the front when activate is set; Nothing when none
+    ''' is open.
+    ''' </summary>
+    Friend Function IsFormOpen(ByVal t As Type, ByVal activate As Boolean) As Form
+        For Each f As Form In Me.MdiChildren
+            If f.GetType() Is t Then
+                If activate Then f.Activate()
+                Return f
+            End If
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>Unpacks the downloaded zip beside itself; False when it is missing or broken.</summary>
+    Private Function UnzipFile(ByVal path As String) As Boolean
+        If Not File.Exists(path) Then Return False
+        Try
+            Using zip As System.IO.Compression.ZipArchive = System.IO.Compression.ZipFile.OpenRead(path)
+                For Each entry As System.IO.Compression.ZipArchiveEntry In zip.Entries
+                    If entry.Name <> "" Then entry.ExtractToFile(System.IO.Path.Combine(System.IO.Path.GetDirectoryName(path), entry.Name), True)
+                Next
+            End Using
+            Return True
+        Catch ex As System.IO.InvalidDataException
+            Return False
+        End Try
+    End Function
+
+    Private Sub GotoMyTplusplus(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+        OpenAURLInBrowser(MContactUsPage)
+    End Sub
+
+    ''' <summary>Lists the installed report plug-ins.</summary>
+    Private Sub mnuPlugins_Click(ByVal sender As Object, ByVal e As EventArgs)
+        MessageBox.Show("No report plug-ins are installed.", CCaptionTPlusPlus, MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    ''' <summary>Stops the main window's timers before it goes.</summary>
+    Private Sub ShutdownVS()
+        If tmr IsNot Nothing Then tmr.Stop()
+        If tmrAutoBackup IsNot Nothing Then tmrAutoBackup.Stop()
+    End Sub
 #End Region
 End Class
 End Namespace

@@ -13,7 +13,7 @@ Namespace UI
         ''' </summary>
         Public Function LoadIcon(ByVal name As String) As Image
             Dim path As String = GetResPath(name)
-            If IO.File.Exists(path) Then
+            If System.IO.File.Exists(path) Then
                 Using ico As New Icon(path, 16, 16)
                     Return ico.ToBitmap()
                 End Using
