@@ -155,6 +155,10 @@ Friend Class Splasher
     ''' </summary>
     ''' <remarks></remarks>
     Public Shared Sub ShowThread()
+        MySplashThread = New Threading.Thread(AddressOf Show)
+        MySplashThread.IsBackground = True
+        MySplashThread.SetApartmentState(Threading.ApartmentState.STA)
+        MySplashThread.Start()
     End Sub
 
     ''' <summary>
@@ -162,6 +166,8 @@ Friend Class Splasher
     ''' </summary>
     ''' <remarks></remarks>
     Public Shared Sub Show()
+        MySplashForm = New UI.frmSplash
+        Application.Run(MySplashForm)
     End Sub
 
     ''' <summary>
@@ -169,6 +175,15 @@ Friend Class Splasher
     ''' </summary>
     ''' <remarks></remarks>
     Public Shared Sub Close()
+        If MySplashThread Is Nothing Then Exit Sub
+        Do While MySplashForm Is Nothing OrElse Not MySplashForm.IsHandleCreated
+            If Not MySplashThread.IsAlive Then Exit Sub
+            Threading.Thread.Sleep(20)
+        Loop
+        MySplashForm.Invoke(New MethodInvoker(AddressOf MySplashForm.Close))
+        MySplashThread.Join()
+        MySplashThread = Nothing
+        MySplashForm = Nothing
     End Sub
 
     ''' <summary>
@@ -179,8 +194,12 @@ Friend Class Splasher
     ''' <remarks></remarks>
     Public Shared Property Status() As String
         Get
+            If MySplashForm Is Nothing OrElse Not MySplashForm.IsHandleCreated Then Return ""
+            Return CStr(MySplashForm.Invoke(New Func(Of String)(Function() MySplashForm.UpdateLblStatus)))
         End Get
         Set(ByVal Value As String)
+            If MySplashForm Is Nothing OrElse Not MySplashForm.IsHandleCreated Then Exit Property
+            MySplashForm.Invoke(New MethodInvoker(Sub() MySplashForm.UpdateLblStatus = Value))
         End Set
     End Property
 

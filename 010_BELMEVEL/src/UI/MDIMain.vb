@@ -1014,7 +1014,7 @@ eh:
         Try
             Using zip As System.IO.Compression.ZipArchive = System.IO.Compression.ZipFile.OpenRead(path)
                 For Each entry As System.IO.Compression.ZipArchiveEntry In zip.Entries
-                    If entry.Name <> "" Then entry.ExtractToFile(System.IO.Path.Combine(System.IO.Path.GetDirectoryName(path), entry.Name), True)
+                    If entry.Name <> "" Then System.IO.Compression.ZipFileExtensions.ExtractToFile(entry, System.IO.Path.Combine(System.IO.Path.GetDirectoryName(path), entry.Name), True)
                 Next
             End Using
             Return True

@@ -1,0 +1,54 @@
+Imports System.Threading
+
+''' <summary>
+''' The program's start: splash, the start screen (open or create a company), the setup
+''' assistant for a new company, the company opened and its user logged in, then the main
+''' window.
+''' </summary>
+Friend Module StartUp
+    <STAThread()> _
+    Public Sub Main()
+        Application.EnableVisualStyles()
+        Application.SetCompatibleTextRenderingDefault(False)
+        LogManager.Log = log4net.LogManager.GetLogger("BELMEVEL")
+
+        Splasher.ShowThread()
+        Splasher.Status = "Starting..."
+        Dim mode As New AppStartupMode
+        mode.Startup()
+        Dim companies As New CompanyCollection
+        BELMEVELApplication = TPlusPlusApplication.GetInstance()
+        BELMEVELInstance = New TPlusPlusInstance(companies)
+        Thread.Sleep(800)
+        Splasher.Close()
+
+        Do
+            StartUpWizard.NextScreen = Nothing
+            Using pick As New UI.frmPickATask
+                StartUpWizard.CurrentScreen = pick
+                pick.ShowDialog()
+            End Using
+            If StartUpWizard.NextScreen Is Nothing Then Exit Do
+
+            If StartUpWizard.NextScreen.Type Is GetType(UI.frmNMTaskWiz) Then
+                Using wizard As New UI.frmNMTaskWiz
+                    If wizard.ShowDialog() <> DialogResult.OK Then Continue Do
+                End Using
+            End If
+
+            If companies.OpenCompany() <> eOpenCompanyResult.eOCR_OPENED Then Continue Do
+            Using login As New UI.DlgLogin
+                If login.ShowDialog() <> DialogResult.OK Then
+                    companies.ShutDown(companies.ActiveCompany, True)
+                    Continue Do
+                End If
+            End Using
+
+            Dim main As UI.MDIMain = UI.MDIMain.DefInstance
+            TPPUI.MDIForm = main
+            Application.Run(main)
+            Exit Do
+        Loop
+        mode.Shutdown()
+    End Sub
+End Module
