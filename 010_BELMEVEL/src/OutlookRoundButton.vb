@@ -51,4 +51,19 @@ Public Class OutlookRoundButton
     Private Sub OutlookButton_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
     End Sub
 #End Region
+#Region "Look settings"
+    ' How the button is drawn (alpha of its parts, blend animation, focus frame); stored for the
+    ' button's painting.
+    Public Property UpperColorAlpha As Byte = 100
+    Public Property Transparency As Byte = 255
+    Public Property MouseOverUpperColorAlpha As Byte
+    Public Property MouseOverInterColorAlpha As Byte
+    Public Property MouseOverFramePenAlpha As Byte = 255
+    Public Property FramePenAlpha As Byte = 255
+    Public Property AlphaBlendAnimationEnabled As Boolean
+    Public Property AlphaBlendAnimationStep As Integer
+    Public Property FocusColor As Color = Color.Black
+    Public Property ControlLayout As OutlookControlForm.ControlLayoutList
+#End Region
+
 End Class

@@ -20,6 +20,9 @@ namespace DevExpress.Utils
 
         public void SetToolTip(Control control, string text) { tip.SetToolTip(control, text); }
 
+        /// <summary>The rich tooltip of a control: looks only, the plain tooltip is shown.</summary>
+        public void SetSuperTip(Control control, object superTip) { }
+
         private void OnPopup(object sender, PopupEventArgs e)
         {
             if (BeforeShow == null) return;
