@@ -14,7 +14,7 @@ Public Module Resources
 
     ''' <summary>True when the machine has a working network connection.</summary>
     Public Function IsConnectedToInternet() As Boolean
-        Return Net.NetworkInformation.NetworkInterface.GetIsNetworkAvailable()
+        Return System.Net.NetworkInformation.NetworkInterface.GetIsNetworkAvailable()
     End Function
 
     ''' <summary>
@@ -29,6 +29,11 @@ Public Module Resources
     Public Sub DisplayException(ByVal ex As Exception)
         UI.Resources.WriteLogEntry(UI.Resources.GetExceptionDetails(ex))
         MessageBox.Show(ex.Message, CCaptionTPlusPlus, MessageBoxButtons.OK, MessageBoxIcon.Error)
+    End Sub
+
+    ''' <summary>Logs an exception a screen caught and shows its message.</summary>
+    Public Sub HandleException(ByVal ex As Exception)
+        DisplayException(ex)
     End Sub
 
     ''' <summary>Logs and shows the error of an On Error handler.</summary>
