@@ -174,12 +174,14 @@ Partial Friend Class frmPage3 : Inherits BaseSAPage : Implements IWizardPage
     End Sub
 
     ''' <summary>
-    ''' Keeps the books' beginning (also the start of the financial year), the financial year's
-    ''' end and whether several periods are used.
+    ''' Keeps the books' beginning (also the start of the financial year and the last voucher
+    ''' entry date of a company with no vouchers yet), the financial year's end and whether
+    ''' several periods are used.
     ''' </summary>
     Public Overrides Sub SaveData()
         If FeatureSet Is Nothing Then FeatureSet = New FeaturesType
         FeatureSet.BooksBeginningFrom = dtBooks.DateTime
+        FeatureSet.LastVoucherEntryDate = dtBooks.DateTime
         FeatureSet.FinancialYearFrom = dtBooks.DateTime
         FeatureSet.FinancialYearTo = dtFinancialEndDate.DateTime
         FeatureSet.UseFiscalYear = chkMultiPeriod.Checked
