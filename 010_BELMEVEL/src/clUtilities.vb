@@ -273,7 +273,7 @@ Friend Class AppStartupMode
     Inherits NiniHelper
 
     Public Sub New()
-        MyBase.New(Nothing)
+        MyBase.New(ConfigFile("AppStartupMode"))
     End Sub
 
     Public Sub Startup()
@@ -288,7 +288,7 @@ Friend Class BackupSettings
     Inherits NiniHelper
 
     Public Sub New()
-        MyBase.New(Nothing)
+        MyBase.New(ConfigFile("BackupSettings"))
     End Sub
 
     Public Property LastBackupDate() As DateTime
@@ -433,6 +433,16 @@ Friend Module Globals
     End Sub
 
     Public Function GetResPath(ByVal resName As String) As String
+        Return System.IO.Path.Combine(Application.StartupPath, "Resources", resName)
+    End Function
+
+    ''' <summary>
+    ''' The settings file of that name in the program's data folder, created empty the first time.
+    ''' </summary>
+    Friend Function ConfigFile(ByVal name As String) As String
+        Dim path As String = System.IO.Path.Combine(GetApplicationDataPath(), name & ".xml")
+        If Not System.IO.File.Exists(path) Then System.IO.File.WriteAllText(path, "<Nini></Nini>")
+        Return path
     End Function
 End Module
 

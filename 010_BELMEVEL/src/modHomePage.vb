@@ -63,7 +63,7 @@ Friend Class Homepage_Default_View
     Private defaultValue As String
 
     Public Sub New()
-        MyBase.New(Nothing)
+        MyBase.New(ConfigFile("Homepage_Default_View"))
     End Sub
 
     Public Property ArrangeOrder() As String Implements IHomepageView.ArrangeOrder
@@ -85,7 +85,7 @@ Friend Class Homepage_Basic_View
     Private defaultValue As String
 
     Public Sub New()
-        MyBase.New(Nothing)
+        MyBase.New(ConfigFile("Homepage_Basic_View"))
     End Sub
 
     Public Property ArrangeOrder() As String Implements IHomepageView.ArrangeOrder
@@ -107,7 +107,7 @@ Friend Class Homepage_Accounts_View
     Private defaultValue As String
 
     Public Sub New()
-        MyBase.New(Nothing)
+        MyBase.New(ConfigFile("Homepage_Accounts_View"))
     End Sub
 
     Public Property ArrangeOrder() As String Implements IHomepageView.ArrangeOrder
@@ -132,7 +132,7 @@ Friend Class HomepageSettings
     Inherits NiniHelper
 
     Public Sub New()
-        MyBase.New(Nothing)
+        MyBase.New(ConfigFile("HomepageSettings"))
     End Sub
 
     Public Property View() As String

@@ -36,6 +36,11 @@ Partial Class frmPickATask
         Me.lnkInstallSQLExpress = New System.Windows.Forms.LinkLabel()
         Me.lnkBackup = New System.Windows.Forms.LinkLabel()
         Me.PictureBox2 = New System.Windows.Forms.PictureBox()
+        Me.lnkOpen = New System.Windows.Forms.LinkLabel()
+        Me.lnkNewCompany = New System.Windows.Forms.LinkLabel()
+        Me.lnkImport = New System.Windows.Forms.LinkLabel()
+        Me.lnkDetachDatabase = New System.Windows.Forms.LinkLabel()
+        Me.TableLayoutPanel2 = New System.Windows.Forms.TableLayoutPanel()
         Me.gradientLabel1.SuspendLayout()
         Me.TableLayoutPanel1.SuspendLayout()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -225,18 +230,40 @@ Partial Class frmPickATask
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(797, 469)
-        Me.Controls.Add(Me.lnkInstallSQLExpress)
-        Me.Controls.Add(Me.lnkRestore)
-        Me.Controls.Add(Me.lnkOpen)
-        Me.Controls.Add(Me.lnkBackup)
-        Me.Controls.Add(Me.lnkImport)
-        Me.Controls.Add(Me.lnkAttachDatabase)
-        Me.Controls.Add(Me.llbPracticeUsing)
-        Me.Controls.Add(Me.PictureBox2)
+        Me.lnkOpen.Text = "Open Company"
+        Me.lnkOpen.Name = "lnkOpen"
+        Me.lnkNewCompany.Text = "New Company"
+        Me.lnkNewCompany.Name = "lnkNewCompany"
+        Me.lnkImport.Text = "Import"
+        Me.lnkImport.Name = "lnkImport"
+        Me.lnkDetachDatabase.Text = "Detach Database"
+        Me.lnkDetachDatabase.Name = "lnkDetachDatabase"
+        For Each lnk As System.Windows.Forms.LinkLabel In New System.Windows.Forms.LinkLabel() {Me.lnkOpen, Me.lnkNewCompany, Me.lnkImport, Me.lnkDetachDatabase}
+            lnk.AutoSize = True
+            lnk.Dock = System.Windows.Forms.DockStyle.Fill
+            lnk.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point)
+            lnk.Margin = New System.Windows.Forms.Padding(6, 5, 6, 8)
+            lnk.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+            lnk.VisitedLinkColor = System.Drawing.Color.Blue
+        Next
+        Me.TableLayoutPanel2.BackColor = System.Drawing.Color.Transparent
+        Me.TableLayoutPanel2.ColumnCount = 3
+        Me.TableLayoutPanel2.RowCount = 5
+        Me.TableLayoutPanel2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TableLayoutPanel2.Name = "TableLayoutPanel2"
+        Me.TableLayoutPanel2.Controls.Add(Me.lnkOpen, 0, 0)
+        Me.TableLayoutPanel2.Controls.Add(Me.lnkRestore, 1, 0)
+        Me.TableLayoutPanel2.Controls.Add(Me.lnkBackup, 2, 0)
+        Me.TableLayoutPanel2.Controls.Add(Me.lnkNewCompany, 0, 1)
+        Me.TableLayoutPanel2.Controls.Add(Me.llbPracticeUsing, 1, 1)
+        Me.TableLayoutPanel2.Controls.Add(Me.lnkDetachDatabase, 2, 1)
+        Me.TableLayoutPanel2.Controls.Add(Me.PictureBox2, 0, 2)
+        Me.TableLayoutPanel2.Controls.Add(Me.lnkImport, 1, 2)
+        Me.TableLayoutPanel2.Controls.Add(Me.lnkAttachDatabase, 2, 2)
+        Me.TableLayoutPanel2.Controls.Add(Me.lnkInstallSQLExpress, 0, 3)
+        Me.TableLayoutPanel2.Controls.Add(Me.LinkLabel2, 0, 4)
+        Me.Controls.Add(Me.TableLayoutPanel2)
         Me.Controls.Add(Me.gradientLabel1)
-        Me.Controls.Add(Me.LinkLabel2)
-        Me.Controls.Add(Me.lnkDetachDatabase)
-        Me.Controls.Add(Me.lnkNewCompany)
         Me.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point)
         Me.ForeColor = System.Drawing.Color.White
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
@@ -267,6 +294,7 @@ Partial Class frmPickATask
     Private WithEvents visualTipProvider As Skybound.VisualTips.VisualTipProvider
     Friend WithEvents lnkDetachDatabase As System.Windows.Forms.LinkLabel
     Friend WithEvents lnkNewCompany As System.Windows.Forms.LinkLabel
+    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
 
 End Class
 End Namespace
