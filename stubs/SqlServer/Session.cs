@@ -40,6 +40,41 @@ namespace SqlServer
         byte[] tranId = new byte[8];
         static readonly object ddlLock = new object();
 
+        // The catalog views the program's scripts may ask (sysobjects, sys.*, INFORMATION_SCHEMA.*), over SQLite's own.
+        static readonly string[] CatalogViews =
+        {
+            "CREATE TEMP VIEW sysobjects AS SELECT name, rowid AS id, CASE type WHEN 'table' THEN 'U' ELSE 'V' END AS xtype, CASE type WHEN 'table' THEN 'U' ELSE 'V' END AS type, 0 AS uid, 0 AS parent_obj, 1 AS schema_id FROM main.sqlite_master WHERE type IN ('table','view') AND name NOT LIKE 'sqlite%' AND name <> '__procs' " +
+            "UNION ALL SELECT name, 1000000 + rowid, CASE kind WHEN 'F' THEN 'FN' WHEN 'T' THEN 'TR' ELSE 'P' END, CASE kind WHEN 'F' THEN 'FN' WHEN 'T' THEN 'TR' ELSE 'P' END, 0, 0, 1 FROM main.__procs",
+            "CREATE TEMP VIEW sys_objects AS SELECT name, id AS object_id, type, xtype AS type_desc, schema_id, parent_obj AS parent_object_id FROM sysobjects",
+            "CREATE TEMP VIEW sys_tables AS SELECT name, object_id, schema_id, type FROM sys_objects WHERE type = 'U'",
+            "CREATE TEMP VIEW sys_views AS SELECT name, object_id, schema_id, type FROM sys_objects WHERE type = 'V'",
+            "CREATE TEMP VIEW sys_procedures AS SELECT name, object_id, schema_id, type FROM sys_objects WHERE type = 'P'",
+            "CREATE TEMP VIEW INFORMATION_SCHEMA_TABLES AS SELECT @db AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, name AS TABLE_NAME, CASE type WHEN 'table' THEN 'BASE TABLE' ELSE 'VIEW' END AS TABLE_TYPE FROM main.sqlite_master WHERE type IN ('table','view') AND name NOT LIKE 'sqlite%' AND name <> '__procs'",
+            "CREATE TEMP VIEW INFORMATION_SCHEMA_ROUTINES AS SELECT @db AS ROUTINE_CATALOG, 'dbo' AS ROUTINE_SCHEMA, name AS ROUTINE_NAME, name AS SPECIFIC_NAME, CASE kind WHEN 'F' THEN 'FUNCTION' ELSE 'PROCEDURE' END AS ROUTINE_TYPE, definition AS ROUTINE_DEFINITION FROM main.__procs WHERE kind IN ('P','F')",
+            "CREATE TEMP VIEW INFORMATION_SCHEMA_COLUMNS AS SELECT @db AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, m.name AS TABLE_NAME, p.name AS COLUMN_NAME, p.cid + 1 AS ORDINAL_POSITION, p.dflt_value AS COLUMN_DEFAULT, " +
+            "CASE p.\"notnull\" WHEN 1 THEN 'NO' ELSE 'YES' END AS IS_NULLABLE, CASE WHEN p.type = 'INTEGER' THEN 'int' WHEN instr(p.type, '(') > 0 THEN lower(trim(substr(p.type, 1, instr(p.type, '(') - 1))) ELSE lower(p.type) END AS DATA_TYPE, " +
+            "CASE WHEN instr(p.type, '(') > 0 AND (p.type LIKE '%char%' OR p.type LIKE '%binary%') THEN CASE WHEN p.type LIKE '%max%' THEN -1 ELSE CAST(substr(p.type, instr(p.type, '(') + 1) AS INTEGER) END END AS CHARACTER_MAXIMUM_LENGTH " +
+            "FROM main.sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type IN ('table','view') AND m.name NOT LIKE 'sqlite%' AND m.name <> '__procs'",
+            "CREATE TEMP VIEW sys_columns AS SELECT c.COLUMN_NAME AS name, o.id AS object_id, c.ORDINAL_POSITION AS column_id FROM INFORMATION_SCHEMA_COLUMNS c JOIN sysobjects o ON o.name = c.TABLE_NAME",
+            "CREATE TEMP VIEW syscolumns AS SELECT name, object_id AS id, column_id AS colid FROM sys_columns",
+            "CREATE TEMP TABLE sysdatabases (name TEXT COLLATE NOCASE, dbid INTEGER, filename TEXT)",
+            "CREATE TEMP VIEW sys_databases AS SELECT name, dbid AS database_id FROM sysdatabases",
+        };
+
+        // Fills sysdatabases from the data folder before a statement that reads it.
+        public void RefreshDatabases()
+        {
+            Exec("DELETE FROM temp.sysdatabases");
+            int id = 5;
+            foreach (var f in Directory.GetFiles(Program.DataFolder, "*.db").OrderBy(x => x))
+                using (var c = conn.CreateCommand())
+                {
+                    c.CommandText = "INSERT INTO temp.sysdatabases VALUES (@n, @i, @f)";
+                    c.Parameters.AddWithValue("@n", Path.GetFileNameWithoutExtension(f)); c.Parameters.AddWithValue("@i", id++); c.Parameters.AddWithValue("@f", f);
+                    c.ExecuteNonQuery();
+                }
+        }
+
         static readonly bool Trace = Environment.GetEnvironmentVariable("SQLSERVER_TRACE") == "1";
 
         public static string PathOf(string db)
@@ -63,8 +98,10 @@ namespace SqlServer
             conn.DefaultTimeout = 60;
             Functions.Register(conn);
             Exec("PRAGMA busy_timeout = 30000");
+            Exec("PRAGMA journal_mode = WAL");
             Exec("CREATE TABLE IF NOT EXISTS __procs (name TEXT PRIMARY KEY COLLATE NOCASE, kind TEXT, definition TEXT)");
-            Database = db; attached.Clear(); textColumns = null; tranCount = 0;
+            foreach (var view in CatalogViews) Exec(view.Replace("@db", "'" + db.Replace("'", "''") + "'"));
+            Database = db; attached.Clear(); textColumns = null; declared.Clear(); tranCount = 0;
             var funcs = new List<KeyValuePair<string, string>>();
             using (var c = conn.CreateCommand())
             {
@@ -127,7 +164,7 @@ namespace SqlServer
 
         public void Batch(string text, TdsWriter writer)
         {
-            w = writer; inProc = false;
+            w = writer; inProc = false; statementFailed = false; tryDepth = 0;
             bool failed = false;
             foreach (string part in SplitGo(text))
             {
@@ -136,7 +173,7 @@ namespace SqlServer
                 catch (ReturnSignal) { }
                 catch (Exception ex) { Error(ex); failed = true; }
             }
-            w.Done(0xFD, failed ? TdsWriter.DoneError : 0, 0, 0);
+            w.Done(0xFD, failed || statementFailed ? TdsWriter.DoneError : 0, 0, 0);
         }
 
         static IEnumerable<string> SplitGo(string text)
@@ -152,7 +189,16 @@ namespace SqlServer
 
         void Error(Exception ex)
         {
-            var e = ex as TSqlError; int number = 50000; string msg = ex.Message;
+            string msg; int number = Describe(ex, out msg);
+            if (!(ex is TSqlError) && !(ex is SqliteException)) Console.Error.WriteLine(ex);
+            lastError = number; lastErrorMessage = msg;
+            w.Message(true, number, 16, msg, null);
+        }
+
+        // SQL Server's number and wording for an error.
+        static int Describe(Exception ex, out string msg)
+        {
+            var e = ex as TSqlError; int number = 50000; msg = ex.Message;
             if (e != null) number = e.Number;
             else if (ex is SqliteException)
             {
@@ -162,9 +208,7 @@ namespace SqlServer
                 else if (msg.Contains("NOT NULL constraint failed")) { number = 515; msg = "Cannot insert the value NULL into column '" + After(msg, "failed: ") + "'."; }
                 else if (msg.Contains("already exists")) number = 2714;
             }
-            else if (!(ex is TSqlError)) Console.Error.WriteLine(ex);
-            lastError = number;
-            w.Message(true, number, 16, msg, null);
+            return number;
         }
 
         static string After(string s, string what)
@@ -175,7 +219,7 @@ namespace SqlServer
 
         public void Rpc(string proc, List<RpcParam> ps, TdsWriter writer)
         {
-            w = writer; inProc = true;
+            w = writer; inProc = true; statementFailed = false; tryDepth = 0;
             object ret = 0; bool failed = false;
             var saved = vars;
             try
@@ -207,7 +251,7 @@ namespace SqlServer
                     w.TypeInfo(col); w.Value(col, ConvertValue(col, ps[i].Value));
                 }
             }
-            w.Done(0xFE, failed ? TdsWriter.DoneError : 0, 0, 0);
+            w.Done(0xFE, failed || statementFailed ? TdsWriter.DoneError : 0, 0, 0);
         }
 
         static string At(string name) { return name.StartsWith("@") ? name : "@" + name; }
@@ -256,16 +300,41 @@ namespace SqlServer
                     }
                     break;
                 case "try":
-                    try { Run(s.Body); }
-                    catch (Exception ex) when (ex is TSqlError || ex is SqliteException)
                     {
-                        lastError = ex is TSqlError ? ((TSqlError)ex).Number : 50000;
-                        vars["@__error_message"] = new Variable { Value = ex.Message, IsText = true };
-                        Run(s.Catch);
+                        Exception err = null;
+                        tryDepth++;
+                        try { Run(s.Body); }
+                        catch (Exception ex) when (ex is TSqlError || ex is SqliteException) { err = ex; }
+                        finally { tryDepth--; }
+                        if (err != null)
+                        {
+                            lastError = Describe(err, out lastErrorMessage);
+                            vars["@__error_message"] = new Variable { Value = err.Message, IsText = true };
+                            Run(s.Catch);
+                        }
                     }
                     break;
-                default: Simple(s); break;
+                default:
+                    try { Simple(s); }
+                    catch (Exception ex) when (tryDepth == 0 && StatementLevel(ex))
+                    {
+                        // Like SQL Server, a constraint violation or a failed DROP ends the statement, not the batch.
+                        Error(ex); statementFailed = true;
+                    }
+                    break;
             }
+        }
+
+        int tryDepth;
+        string lastErrorMessage;
+        bool statementFailed;
+
+        static bool StatementLevel(Exception ex)
+        {
+            var e = ex as TSqlError;
+            if (e != null) return e.Number == 3701 || e.Number == 2714 || e.Number == 1801;
+            string m = ex.Message;
+            return ex is SqliteException && (m.Contains("constraint failed") || m.Contains("already exists"));
         }
 
         bool Truth(List<Tok> cond)
@@ -295,7 +364,7 @@ namespace SqlServer
             var cmd = conn.CreateCommand();
             cmd.CommandText = tr.Serialize(toks);
             if (Trace) Console.Error.WriteLine("[" + Database + "] " + cmd.CommandText);
-            foreach (var k in toks.Where(x => x.Kind == TokKind.Var).Select(x => x.Text).Distinct(StringComparer.OrdinalIgnoreCase))
+            foreach (var k in toks.Where(x => x.Kind == TokKind.Var && !IsTableVariable(x.Text)).Select(x => x.Text).Distinct(StringComparer.OrdinalIgnoreCase))
             {
                 Variable v;
                 if (!vars.TryGetValue(k, out v)) throw new TSqlError(137, "Must declare the scalar variable \"" + k + "\".");
@@ -332,6 +401,7 @@ namespace SqlServer
                 case "ROLLBACK": RollbackTran(w); return;
                 case "SAVE": case "GRANT": case "DENY": case "REVOKE": case "DBCC": case "CHECKPOINT": return;
                 case "USE": Use(b.Text); return;
+                case "BACKUP": case "RESTORE": BackupRestore(t); return;
                 case "EXEC": case "EXECUTE": ExecStatement(t); return;
                 case "TRUNCATE":
                     { var q = new List<Tok> { Translator.Raw("DELETE FROM") }; q.AddRange(t.Skip(2)); Query(q, 0xC4); return; }
@@ -343,7 +413,7 @@ namespace SqlServer
                     {
                         var q = new List<Tok> { Translator.Raw("CREATE"), Translator.Raw(t[into + 1].Kind == TokKind.Word && t[into + 1].Text.StartsWith("#") ? "TEMP TABLE" : "TABLE"), t[into + 1], Translator.Raw("AS") };
                         q.AddRange(t.Take(into)); q.AddRange(t.Skip(into + 2));
-                        Query(q, 0xC1); textColumns = null; return;
+                        Query(q, 0xC1); textColumns = null; declared.Clear(); return;
                     }
                     Query(t, 0xC1); return;
                 case "INSERT": Query(t, 0xC3); return;
@@ -390,7 +460,16 @@ namespace SqlServer
                 if (item.Count < 2 || item[0].Kind != TokKind.Var) continue;
                 int i = 1; if (item[i].Is("AS")) i++;
                 string type = item[i].Text.ToLowerInvariant();
-                if (type == "table" || type == "cursor") throw new TSqlError(50000, "DECLARE " + type + " is not supported by the stand-in.");
+                if (type == "table")
+                {
+                    // DECLARE @t TABLE (...): a temporary table named "@t"
+                    Exec("DROP TABLE IF EXISTS temp.\"" + item[0].Text + "\"");
+                    var q = new List<Tok> { Translator.Raw("CREATE TEMP TABLE"), new Tok(TokKind.Quoted, item[0].Text) }; q.AddRange(item.Skip(i + 1));
+                    vars[item[0].Text] = new Variable { Type = "table" };
+                    Query(Schema.CreateTable(q), 0); textColumns = null; declared.Clear();
+                    continue;
+                }
+                if (type == "cursor") throw new TSqlError(50000, "DECLARE CURSOR is not supported by the stand-in.");
                 int eq = item.FindIndex(x => x.IsOp("="));
                 var v = new Variable { Type = type, IsText = IsTextType(type) };
                 vars[item[0].Text] = v;
@@ -485,7 +564,7 @@ namespace SqlServer
             using (var cmd = Command(t))
             using (var r = cmd.ExecuteReader())
             {
-                if (r.FieldCount > 0) { rowcount = Results.Write(w, r, inProc, nocount); return; }
+                if (r.FieldCount > 0) { rowcount = Results.Write(w, r, inProc, nocount, DeclaredType, AggregateHints(t)); return; }
                 while (r.Read()) { }
                 rowcount = Math.Max(0, r.RecordsAffected);
                 w.Done(inProc ? 0xFF : 0xFD, TdsWriter.DoneMore | (nocount ? 0 : TdsWriter.DoneCount), curCmd, rowcount);
@@ -612,19 +691,57 @@ namespace SqlServer
             }
         }
 
+        static string HostPath(string path) { return path.Replace('\\', '/'); }
+
+        // BACKUP DATABASE x TO DISK = 'file' / RESTORE DATABASE x FROM DISK = 'file': copies of the SQLite file.
+        void BackupRestore(List<Tok> t)
+        {
+            if (t.Count < 3 || !t[1].Is("DATABASE")) return;
+            string db = t[2].Text;
+            var file = t.FirstOrDefault(x => x.Kind == TokKind.Str);
+            if (file == null) throw new TSqlError(3201, "Cannot open backup device.");
+            string path = HostPath(file.Text);
+            if (t[0].Is("BACKUP"))
+            {
+                if (!File.Exists(PathOf(db))) throw new TSqlError(911, "Database '" + db + "' does not exist. Make sure that the name is entered correctly.");
+                if (File.Exists(path)) File.Delete(path);
+                string dir = Path.GetDirectoryName(Path.GetFullPath(path)); if (!string.IsNullOrEmpty(dir)) Directory.CreateDirectory(dir);
+                using (var c = new SqliteConnection("Data Source=" + PathOf(db) + ";Pooling=False"))
+                {
+                    c.Open();
+                    using (var cmd = c.CreateCommand()) { cmd.CommandText = "VACUUM INTO @p"; cmd.Parameters.AddWithValue("@p", Path.GetFullPath(path)); cmd.ExecuteNonQuery(); }
+                }
+                w.Message(false, 3014, 0, "BACKUP DATABASE successfully processed.", null);
+            }
+            else
+            {
+                if (db.Equals(Database, StringComparison.OrdinalIgnoreCase)) throw new TSqlError(3101, "Exclusive access could not be obtained because the database is in use.");
+                if (!File.Exists(path)) throw new TSqlError(3201, "Cannot open backup device '" + file.Text + "'. Operating system error 2(The system cannot find the file specified.).");
+                if (File.Exists(PathOf(db)) && !t.Any(x => x.Is("REPLACE"))) throw new TSqlError(3154, "The backup set holds a backup of a database other than the existing '" + db + "' database.");
+                string tmp = PathOf(db) + ".restore";
+                File.Copy(path, tmp, true);
+                if (File.Exists(PathOf(db))) { File.Delete(PathOf(db)); File.Delete(PathOf(db) + "-wal"); File.Delete(PathOf(db) + "-shm"); }
+                File.Move(tmp, PathOf(db));
+                w.Message(false, 3014, 0, "RESTORE DATABASE successfully processed.", null);
+            }
+        }
+
         // ---------------- DDL ----------------
 
         void Ddl(Stmt s)
         {
             var t = s.Tokens; string what = t[1].Upper;
             bool create = t[0].Is("CREATE"), alter = t[0].Is("ALTER"), drop = t[0].Is("DROP");
-            textColumns = null;
+            textColumns = null; declared.Clear();
             if (what == "DATABASE")
             {
                 string db = t[2].Text;
                 if (create)
                 {
                     if (File.Exists(PathOf(db))) throw new TSqlError(1801, "Database '" + db + "' already exists. Choose a different database name.");
+                    // CREATE DATABASE x ON (FILENAME = 'file') ... FOR ATTACH: the file is a database this stand-in wrote (a copy of its SQLite file).
+                    var file = t.FirstOrDefault(x => x.Kind == TokKind.Str);
+                    if (t.Any(x => x.Is("ATTACH")) && file != null && File.Exists(HostPath(file.Text))) { File.Copy(HostPath(file.Text), PathOf(db)); return; }
                     using (var c = new SqliteConnection("Data Source=" + PathOf(db) + ";Pooling=False")) { c.Open(); using (var cmd = c.CreateCommand()) { cmd.CommandText = "CREATE TABLE IF NOT EXISTS __procs (name TEXT PRIMARY KEY COLLATE NOCASE, kind TEXT, definition TEXT)"; cmd.ExecuteNonQuery(); } }
                 }
                 else if (drop)
@@ -632,7 +749,7 @@ namespace SqlServer
                     if (db.Equals(Database, StringComparison.OrdinalIgnoreCase)) throw new TSqlError(3702, "Cannot drop database \"" + db + "\" because it is currently in use.");
                     if (!File.Exists(PathOf(db))) throw new TSqlError(3701, "Cannot drop the database '" + db + "', because it does not exist or you do not have permission.");
                     if (attached.Contains(db)) { Exec("DETACH DATABASE \"" + db.ToLowerInvariant() + "\""); attached.Remove(db); }
-                    File.Delete(PathOf(db));
+                    File.Delete(PathOf(db)); File.Delete(PathOf(db) + "-wal"); File.Delete(PathOf(db) + "-shm");
                 }
                 return;
             }
@@ -687,7 +804,81 @@ namespace SqlServer
                 var name = t.Count > 4 && t[3].IsOp(".") ? t[4] : t[2];
                 Query(new List<Tok> { Translator.Raw("DROP INDEX IF EXISTS"), name }, 0); return;
             }
-            Query(t, 0);
+            try { Query(t, 0); }
+            catch (SqliteException ex) when (drop && ex.Message.Contains("no such"))
+            {
+                throw new TSqlError(3701, "Cannot drop the " + what.ToLowerInvariant() + " '" + t[t.Count - 1].Text + "', because it does not exist or you do not have permission.");
+            }
+        }
+
+        static readonly HashSet<string> Aggregates = new HashSet<string>(StringComparer.OrdinalIgnoreCase) { "SUM", "MIN", "MAX" };
+
+        // For each select-list item of the form [ISNULL(]SUM|MIN|MAX([alias.]column)[, x)], the column's
+        // declared type when it is money, decimal or float; the rest null.
+        string[] AggregateHints(List<Tok> t)
+        {
+            if (t.Count < 2 || !t[0].Is("SELECT")) return null;
+            int from = IndexAtDepth0(t, "FROM"); if (from < 0) return null;
+            int i = 1; if (t[i].Is("DISTINCT") || t[i].Is("ALL")) i++;
+            if (t[i].Is("TOP")) { i += 2; if (t[i].Is("PERCENT")) i++; }
+            var items = SplitArgs(t, i, from);
+            var hints = new string[items.Count]; bool any = false;
+            for (int k = 0; k < items.Count; k++)
+            {
+                var it = items[k]; int p = 0;
+                if (it.Count > 3 && (it[0].Is("ISNULL") || it[0].Is("COALESCE")) && it[1].IsOp("(")) p = 2;
+                if (!(it.Count > p + 3 && Aggregates.Contains(it[p].Text) && it[p].Kind == TokKind.Word && it[p + 1].IsOp("("))) continue;
+                int c = p + 2; if (it[c].Is("DISTINCT")) c++;
+                string alias = null, column;
+                if (it[c].IsName && it[c + 1].IsOp(")")) column = it[c].Text;
+                else if (it.Count > c + 3 && it[c].IsName && it[c + 1].IsOp(".") && it[c + 2].IsName && it[c + 3].IsOp(")")) { alias = it[c].Text; column = it[c + 2].Text; }
+                else continue;
+                string type = null;
+                try { type = alias != null ? DeclaredType("main", TableOf(t, from, alias), column) : UniqueType(t, from, column); } catch (SqliteException) { }
+                if (type != null && (type.Contains("money") || type.StartsWith("decimal") || type.StartsWith("numeric") || type == "float" || type == "real"))
+                { hints[k] = type.StartsWith("decimal") || type.StartsWith("numeric") ? "decimal(38" + (type.Contains(",") ? type.Substring(type.IndexOf(',')) : ",0)") : type; any = true; }
+            }
+            return any ? hints : null;
+        }
+
+        // The table an alias of the FROM clause stands for (or the name itself).
+        static string TableOf(List<Tok> t, int from, string alias)
+        {
+            for (int i = from + 1; i + 1 < t.Count; i++)
+            {
+                if (!t[i].IsName) continue;
+                int j = i + 1; if (t[j].Is("AS") && j + 1 < t.Count) j++;
+                if (t[j].IsName && t[j].Text.Equals(alias, StringComparison.OrdinalIgnoreCase) && !t[i].IsOp(".")) return t[i].Text;
+            }
+            return alias;
+        }
+
+        // The declared type of a column among the FROM clause's tables, when exactly one has it.
+        string UniqueType(List<Tok> t, int from, string column)
+        {
+            string found = null;
+            for (int i = from + 1; i < t.Count; i++)
+            {
+                if (!t[i].IsName || (i > 0 && t[i - 1].IsOp(".")) || (i + 1 < t.Count && t[i + 1].IsOp("."))) continue;
+                string type = DeclaredType("main", t[i].Text, column);
+                if (type != null) { if (found != null && found != type) return null; found = type; }
+            }
+            return found;
+        }
+
+        readonly Dictionary<string, string> declared = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
+
+        // The full declared type ("nvarchar(50)", "decimal(18,2)") of a table column, lower case.
+        string DeclaredType(string catalog, string table, string column)
+        {
+            string key = (catalog ?? "main") + "." + table + "." + column, type;
+            if (declared.TryGetValue(key, out type)) return type;
+            using (var c = conn.CreateCommand())
+            {
+                c.CommandText = "SELECT name, type FROM pragma_table_info(@t, @s)"; c.Parameters.AddWithValue("@t", table); c.Parameters.AddWithValue("@s", catalog ?? "main");
+                using (var r = c.ExecuteReader()) while (r.Read()) declared[(catalog ?? "main") + "." + table + "." + r.GetString(0)] = r.GetString(1).ToLowerInvariant().Replace(" ", "");
+            }
+            return declared.TryGetValue(key, out type) ? type : null;
         }
 
         // ---------------- ITranslateContext ----------------
@@ -725,6 +916,8 @@ namespace SqlServer
             bool v; return textColumns.TryGetValue(name, out v) && v;
         }
 
+        public bool IsTableVariable(string name) { Variable v; return vars.TryGetValue(name, out v) && v.Type == "table"; }
+
         public bool IsTextVariable(string name) { Variable v; return vars.TryGetValue(name, out v) && (v.IsText || (v.Type == null && v.Value is string)); }
 
         public void Attach(string database)
@@ -746,6 +939,8 @@ namespace SqlServer
                 case "@@ROWCOUNT": return rowcount;
                 case "@@TRANCOUNT": return (long)tranCount;
                 case "@@ERROR": return (long)lastError;
+                case "ERROR_NUMBER": return (long)lastError;
+                case "ERROR_MESSAGE": return lastErrorMessage;
                 case "@@VERSION": return "Microsoft SQL Server 2012 (stand-in over SQLite)";
                 case "@@SERVERNAME": return "SqlServer";
                 case "@@SPID": return 51L;

@@ -15,6 +15,8 @@ namespace SqlServer
         bool IsTextVariable(string name);
         string Database { get; }
         void Attach(string database);
+        void RefreshDatabases();
+        bool IsTableVariable(string name);
         object SysVar(string name);
     }
 
@@ -31,7 +33,7 @@ namespace SqlServer
             { "REPLICATE", "tsql_replicate" }, { "STR", "tsql_str" }, { "ISNUMERIC", "tsql_isnumeric" }, { "ISDATE", "tsql_isdate" },
             { "ASCII", "unicode" }, { "NCHAR", "char" }, { "CONCAT", "tsql_concat" }, { "COUNT_BIG", "count" }, { "REVERSE", "tsql_reverse" },
             { "ROUND", "tsql_round" }, { "CDATE", "tsql_cdate" }, { "CSTR", "tsql_cstr" }, { "CDBL", "tsql_cdbl" }, { "CINT", "tsql_cint" },
-            { "CLNG", "tsql_cint" }, { "UCASE", "upper" }, { "LCASE", "lower" }, { "MID", "substr" }, { "TRIM", "trim" }, { "FORMAT", "tsql_format" },
+            { "CLNG", "tsql_cint" }, { "VAL", "tsql_cdbl" }, { "NOW", "tsql_getdate" }, { "DATALENGTH", "length" }, { "UCASE", "upper" }, { "LCASE", "lower" }, { "MID", "substr" }, { "TRIM", "trim" }, { "FORMAT", "tsql_format" },
         };
 
         static readonly HashSet<string> TextFunctions = new HashSet<string>(StringComparer.OrdinalIgnoreCase)
@@ -62,6 +64,15 @@ namespace SqlServer
             {
                 Tok k = t[i];
                 Tok next = i + 1 < t.Count ? t[i + 1] : null;
+                // catalog views: master..sysdatabases, sys.objects, INFORMATION_SCHEMA.TABLES
+                if (k.IsName && k.Text.Equals("master", StringComparison.OrdinalIgnoreCase) && next != null && next.IsOp(".")) { i++; if (i + 1 < t.Count && t[i + 1].IsOp(".")) i++; continue; }
+                if (k.IsName && (k.Text.Equals("sys", StringComparison.OrdinalIgnoreCase) || k.Text.Equals("INFORMATION_SCHEMA", StringComparison.OrdinalIgnoreCase)) && next != null && next.IsOp(".") && i + 2 < t.Count && t[i + 2].IsName)
+                {
+                    string view = k.Text + "_" + t[i + 2].Text;
+                    if (view.Equals("sys_databases", StringComparison.OrdinalIgnoreCase)) ctx.RefreshDatabases();
+                    o.Add(new Tok(TokKind.Quoted, view)); i += 2; continue;
+                }
+                if (k.IsName && k.Text.Equals("sysdatabases", StringComparison.OrdinalIgnoreCase)) ctx.RefreshDatabases();
                 // db..table, db.dbo.table
                 if (k.IsName && next != null && next.IsOp(".") && i + 2 < t.Count &&
                     (t[i + 2].IsOp(".") || (IsDbo(t[i + 2]) && i + 3 < t.Count && t[i + 3].IsOp("."))))
@@ -76,6 +87,8 @@ namespace SqlServer
                     i += skip; continue;
                 }
                 if (IsDbo(k) && next != null && next.IsOp(".")) { i++; continue; }
+                // owner.function( : SQLite's functions have no owner
+                if (k.IsName && next != null && next.IsOp(".") && i + 3 < t.Count && t[i + 2].Kind == TokKind.Word && t[i + 3].IsOp("(")) { i++; continue; }
                 if (k.Is("WITH") && next != null && next.IsOp("(") && i + 2 < t.Count && Hints.Contains(t[i + 2].Text))
                 {
                     int d = 0; for (i++; i < t.Count; i++) { if (t[i].IsOp("(")) d++; else if (t[i].IsOp(")") && --d == 0) break; }
@@ -85,8 +98,16 @@ namespace SqlServer
                 { i += 2; continue; }
                 if (k.Is("COLLATE") && next != null) { o.Add(k); o.Add(Raw("NOCASE")); i++; continue; }
                 if (k.Kind == TokKind.Word && k.Text.StartsWith("#")) { o.Add(new Tok(TokKind.Quoted, k.Text)); continue; }
+                if (k.Kind == TokKind.Var && ctx.IsTableVariable(k.Text)) { o.Add(new Tok(TokKind.Quoted, k.Text)); continue; }
                 if (k.Kind == TokKind.Date) { o.Add(new Tok(TokKind.Str, Functions.Canonical(Functions.ParseDate(k.Text, false)))); continue; }
-                if (k.Kind == TokKind.Str) { o.Add(new Tok(TokKind.Str, NormalizeDateLiteral(k.Text))); continue; }
+                if (k.Kind == TokKind.Str)
+                {
+                    // Jet's LIKE wildcards * and ? in a pattern that has none of SQL's
+                    if (o.Count > 0 && o[o.Count - 1].Is("LIKE") && k.Text.Contains("*") && !k.Text.Contains("%"))
+                    { o.Add(new Tok(TokKind.Str, k.Text.Replace('*', '%').Replace('?', '_'))); continue; }
+                    o.Add(new Tok(TokKind.Str, NormalizeDateLiteral(k.Text))); continue;
+                }
+                if (k.Is("DISTINCTROW")) { o.Add(Raw("DISTINCT")); continue; }
                 if (k.Kind == TokKind.SysVar)
                 {
                     string u = k.Text.ToUpperInvariant();
@@ -130,11 +151,12 @@ namespace SqlServer
                     }
                     if (u == "OBJECT_ID")
                     {
-                        o.Add(Raw("(SELECT min(rowid) FROM sqlite_master WHERE lower(name) = lower(replace(replace(")); i++;
+                        o.Add(Raw("(SELECT min(id) FROM sysobjects WHERE lower(name) = lower(replace(replace(replace(")); i++;
                         int d = 0, j = i + 1; for (; j < t.Count; j++) { if (t[j].IsOp("(")) d++; else if (t[j].IsOp(")") && d-- == 0) break; }
                         o.AddRange(TranslateTokens(t.GetRange(i + 1, j - i - 1)));
-                        o.Add(Raw(", 'dbo.', ''), '[', ''))))")); i = j; continue;
+                        o.Add(Raw(", 'dbo.', ''), '[', ''), ']', '')))")); i = j; continue;
                     }
+                    if ((u == "ERROR_MESSAGE" || u == "ERROR_NUMBER") && i + 2 < t.Count && t[i + 2].IsOp(")")) { o.Add(Literal(ctx.SysVar(u))); i += 2; continue; }
                     if (u == "DB_NAME") { o.Add(new Tok(TokKind.Str, ctx.Database)); i += 2; continue; }
                     string r;
                     if (Renames.TryGetValue(k.Text, out r))
@@ -332,7 +354,10 @@ namespace SqlServer
                     case TokKind.Quoted: sb.Append('"').Append(t.Text.Replace("\"", "\"\"")).Append('"'); break;
                     case TokKind.Str: sb.Append('\'').Append(t.Text.Replace("'", "''")).Append('\''); break;
                     case TokKind.Hex: sb.Append("X'").Append(t.Text.Length % 2 == 1 ? "0" + t.Text : t.Text).Append('\''); break;
-                    default: sb.Append(t.Text); break;
+                    default:
+                        if (t.Kind == TokKind.Word && glue && !t.IsOp(".") && t.Text != "*") sb.Append('"').Append(t.Text).Append('"');
+                        else sb.Append(t.Text);
+                        break;
                 }
             }
         }
