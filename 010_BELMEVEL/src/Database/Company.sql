@@ -360,6 +360,22 @@ BEGIN
 END
 GO
 
+-- Where each company file is backed up (010 DlgBackup.AutoBackup: spCIBackupLocation with
+-- @CompanyFilePath gives one row whose BackupLocation is "" when none is set).
+CREATE TABLE tblBackupLocation (
+    CompanyFilePath nvarchar(260) NOT NULL PRIMARY KEY,
+    BackupLocation nvarchar(260) NULL
+)
+GO
+
+CREATE PROCEDURE spCIBackupLocation
+    @CompanyFilePath nvarchar(260)
+AS
+BEGIN
+    SELECT ISNULL((SELECT BackupLocation FROM tblBackupLocation WHERE CompanyFilePath = @CompanyFilePath), '') AS BackupLocation
+END
+GO
+
 -- ===================================================================================
 -- Currencies and stored values (010 SetupAssistant.UpdateCurrencyTable; 013 CurrencyParser,
 -- frmLCIndentInformation, EditCurrency).
