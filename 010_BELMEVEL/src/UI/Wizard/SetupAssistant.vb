@@ -335,13 +335,14 @@ Friend Class SetupAssistant
     Private Function CreateNewCompanySQLServer() As Boolean
         ' The database is named after the company: its letters and digits, any other character
         ' as "_" ("Acme Traders" becomes Acme_Traders). It is created on the database server and
-        ' the schema script shipped with the program (Database\Company.sql, batches separated by
-        ' GO lines) is run on it; it then becomes the session's company database.
+        ' the schema script shipped with the program (Database\Company.sql in the program's
+        ' folder, batches separated by GO lines) is run on it; it then becomes the session's
+        ' company database.
         Dim sName As String = ""
         If FeatureSet IsNot Nothing AndAlso FeatureSet.Name IsNot Nothing Then sName = FeatureSet.Name.Trim
         Dim sDatabase As String = System.Text.RegularExpressions.Regex.Replace(sName, "[^A-Za-z0-9]", "_")
         If sDatabase.Length = 0 Then Return False
-        Dim sScript As String = System.IO.Path.Combine(System.IO.Path.Combine(Application.StartupPath, "Database"), "Company.sql")
+        Dim sScript As String = System.IO.Path.Combine(System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Database"), "Company.sql")
 
         Try
             Using cn As New System.Data.SqlClient.SqlConnection(SqlClientConnectionString("master"))
