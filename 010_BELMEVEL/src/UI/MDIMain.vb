@@ -388,6 +388,19 @@ Partial Public Class MDIMain
     End Function
 
     Private Sub ProcessNavigateCommand(ByVal accl As Accelerators)
+        Dim gallery As Form = Nothing
+        Select Case accl
+            Case Accelerators.MastersGallery
+                gallery = BELMEVEL.UI.MasterForm.DefInstance
+            Case Accelerators.VouchersGallery
+                gallery = BELMEVEL.UI.TransactionForm.DefInstance
+            Case Accelerators.ReportsGallery
+                gallery = ReportForm.DefInstance
+        End Select
+        If gallery Is Nothing Then Exit Sub
+        gallery.MdiParent = Me
+        gallery.Show()
+        gallery.Activate()
     End Sub
 
     Private Sub MDIMain_MdiChildActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.MdiChildActivate
