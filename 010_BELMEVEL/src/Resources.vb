@@ -31,11 +31,6 @@ Public Module Resources
         MessageBox.Show(ex.Message, CCaptionTPlusPlus, MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
 
-    ''' <summary>Logs an exception a screen caught and shows its message.</summary>
-    Public Sub HandleException(ByVal ex As Exception)
-        DisplayException(ex)
-    End Sub
-
     ''' <summary>Logs and shows the error of an On Error handler.</summary>
     Public Sub DisplayException(ByVal err As ErrObject)
         DisplayException(err.GetException())
