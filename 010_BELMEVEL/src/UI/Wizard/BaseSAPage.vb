@@ -33,6 +33,7 @@ Namespace UI.Wizard
         ''' <summary>Hands the page the assistant that shows it.</summary>
         Public Sub Initialize(ByVal wizard As IWizardController) Implements IWizardPage.Initialize
             Controller = wizard
+            frmWizard = TryCast(wizard, Form)
         End Sub
 
         Public Overridable Function GetPageTitle() As String Implements IWizardPage.GetPageTitle

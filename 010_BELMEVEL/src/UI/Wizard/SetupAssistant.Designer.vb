@@ -191,7 +191,7 @@ Partial Class SetupAssistant
         Me.pnlFill.Controls.Add(Me.lblPageTitle)
         Me.pnlFill.Location = New System.Drawing.Point(118, 74)
         Me.pnlFill.Name = "pnlFill"
-        Me.pnlFill.Size = New System.Drawing.Size(0, 0)
+        Me.pnlFill.Size = New System.Drawing.Size(496, 296)
         Me.pnlFill.TabIndex = 11
         '
         'lblPageTitle

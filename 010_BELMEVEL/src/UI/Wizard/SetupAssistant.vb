@@ -48,7 +48,7 @@ Friend Class SetupAssistant
 #Region "BaseSetupForm_Load"
 
 
-    Private Sub BaseSetupForm_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BaseSetupForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
        
         ' Double buffering with all painting in WM_PAINT reduces flicker as pages swap.
         Me.SetStyle(ControlStyles.DoubleBuffer Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.UserPaint, True)
@@ -60,7 +60,7 @@ Friend Class SetupAssistant
 
             ' The wizard always opens on the company selection page with Back hidden.
             CurrentID = "BELMEVEL.UI.Wizard.CompanySelect"
-            ShowPage(CurrentID)
+            ShowPage(CreateInstance(CurrentID))
 
             Me.ButtonStateVisible(False, True)
 
@@ -81,7 +81,7 @@ Friend Class SetupAssistant
 
         ' The page name is resolved only at run time, so a misspelt name fails here, not at
         ' compile time.
-        Dim ol As Object = CreateObject(sCurrentID)  ' late binding
+        Dim ol As Object = Activator.CreateInstance(PageType(sCurrentID))  ' late binding
         Dim p As IWizardPage = CType(ol, IWizardPage)
         ' Initialize hands the page this controller before it is shown.
         p.Initialize(Me)
@@ -93,7 +93,7 @@ Friend Class SetupAssistant
 
 #Region "BaseSetupForm_Closing"
 
-    Private Sub BaseSetupForm_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub BaseSetupForm_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
         If Me.DialogResult = Windows.Forms.DialogResult.Cancel Then
 
@@ -145,7 +145,7 @@ Friend Class SetupAssistant
 #End Region
 
 #Region "ButtonNext_Click"
-    Private Sub ButtonNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonNext.Click
         LoadPage(True, True)
     End Sub
 
@@ -153,7 +153,7 @@ Friend Class SetupAssistant
 
 #Region "ButtonBack_Click"
 
-    Private Sub ButtonBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBack.Click
         LoadPage(False, True)
         ' Leaving the last page turns the caption back from Finish.
         Me.ButtonNext.Text = " Next > "
@@ -167,10 +167,11 @@ Friend Class SetupAssistant
         Dim oPage As BaseSAPage
 
 
-        ' The current page is taken as the panel's first control and must derive from BaseSAPage,
-        ' or the cast throws.
-        oPage = CType(Me.pnlFill.Controls(0), BaseSAPage)
+        ' The current page is the one ShowPage put in Me.Tag and must derive from BaseSAPage, or
+        ' the cast throws.
+        oPage = CType(Me.Tag, BaseSAPage)
         bValidated = oPage.ValidatePage()
+        If Not bValidated Then Exit Sub
 
         If bValidated = True Then
             Try
