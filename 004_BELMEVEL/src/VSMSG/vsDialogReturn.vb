@@ -1,11 +1,11 @@
 Namespace Global.VSMSG
     ''' <summary>
-    ''' The answer of a BELMEVELMessageBox; Yes is True and No is False, so callers may also use
-    ''' the answer as a Boolean.
+    ''' The button a BELMEVELMessageBox was closed with. Yes is True (-1) and No False (0), so the
+    ''' answer also reads as a Boolean.
     ''' </summary>
     Public Enum vsDialogReturn
-        VbYes = -1
         VbNo = 0
+        VbYes = -1
         VbOK = 1
         VbCancel = 2
     End Enum
