@@ -99,6 +99,15 @@ Friend Class SetupAssistant
 
             Return
         Else
+            ' Closing after Finish (DialogResult OK) creates the company; when that fails the
+            ' assistant stays open.
+            If Me.DialogResult = Windows.Forms.DialogResult.OK Then
+                If CreateNewCompany() Then
+                    PostCreateTasks()
+                Else
+                    e.Cancel = True
+                End If
+            End If
         End If
 
     End Sub
@@ -420,10 +429,11 @@ Friend Class SetupAssistant
 #Region "Do Some kind Of Easy initilaization For Easy Access"
     Private Sub PostCreateTasks()
         ' The new company starts with no security help users, its summary currency set and its
-        ' voucher numbering table filled.
+        ' voucher numbering table filled, and it is the company opened next.
         DeleteSecurityUsersFromUserTable()
         UpdateCurrencyTable()
         UpdateVoucherTypeRenumberTable()
+        DefaultMDBPath = GetDatabase()
     End Sub
 
 #End Region
