@@ -2,9 +2,9 @@ Imports System.Reflection
 Imports System.Windows.Forms
 
 ''' <summary>
-''' P2 new company: the setup assistant's pages keep what was entered, Finish
-''' (SetupAssistant.CreateNewCompany) creates the company database on the database stand-in from
-''' Database/Company.sql, and the program's own login (CompanyCollection.OpenCompany) opens it.
+''' P2 new company: the setup assistant's pages keep what was entered, closing it after Finish
+''' creates the company database on the database stand-in from Database/Company.sql and makes it
+''' the company opened next, and the program's own login (CompanyCollection.OpenCompany) opens it.
 ''' The assistant and its pages are Friend to the program, so they are reached by reflection.
 ''' </summary>
 <Collection("Database")>
@@ -33,7 +33,8 @@ Public Class NewCompanyTests
 
     ''' <summary>
     ''' Fills the company details, periods, TCS and security pages, lets each keep its entries
-    ''' (SaveData) and finishes the assistant; True when the company was created.
+    ''' (SaveData) and closes the assistant after Finish; True when it closed (the company was
+    ''' created), False when it stayed open.
     ''' </summary>
     Private Shared Function Finish(ByVal company As String, ByVal security As String, ByVal password As String) As Boolean
         Dim details As Object = NewPage("frmPage2")
@@ -63,16 +64,20 @@ Public Class NewCompanyTests
         Dim body As Panel = CType(Ctl(assistant, "pnlFill"), Panel)
         body.Controls.Add(CType(securityPage, Control))
         body.Controls.Add(CType(passwordPage, Control))
-        Return CBool(Run(assistant, "CreateNewCompany"))
+        CType(assistant, Form).DialogResult = DialogResult.OK
+        Dim closing As New System.ComponentModel.CancelEventArgs
+        assistant.GetType().GetMethod("BaseSetupForm_Closing", Flags).Invoke(assistant, New Object() {assistant, closing})
+        Return Not closing.Cancel
     End Function
 
     <Fact>
     Public Sub FinishCreatesTheCompanyItsOwnerLogsInto()
         Assert.True(Finish("Acme Traders", "Y", "secret"))
 
+        Assert.Equal("Acme_Traders", DefaultMDBPath)
         Using companies As New CompanyCollection
-            Assert.Equal(eOpenCompanyResult.eOCR_ACCESS_DENIED, companies.OpenCompany("Acme_Traders", True, "Admin", "wrong"))
-            Assert.Equal(eOpenCompanyResult.eOCR_OPENED, companies.OpenCompany("Acme_Traders", True, "Admin", "secret"))
+            Assert.Equal(eOpenCompanyResult.eOCR_ACCESS_DENIED, companies.OpenCompany(DefaultMDBPath, True, "Admin", "wrong"))
+            Assert.Equal(eOpenCompanyResult.eOCR_OPENED, companies.OpenCompany(DefaultMDBPath, True, "Admin", "secret"))
             Dim company As CompanyAccount = DirectCast(companies.Company, CompanyAccount)
             Assert.Equal("Acme Traders", company.Name)
             Assert.Equal("Shivaji Nagar", company.AddressTwo)
