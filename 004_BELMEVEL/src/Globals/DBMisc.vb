@@ -7,9 +7,17 @@ Public Class DBMisc
     Private Shared Function NewCommand(ByVal cn As SqlClient.SqlConnection, ByVal sql As String, ByVal values() As Object) As SqlClient.SqlCommand
         Dim cmd As New SqlClient.SqlCommand(sql, cn)
         For i As Integer = 0 To values.Length - 1
-            cmd.Parameters.AddWithValue("@p" & i, If(values(i), DBNull.Value))
+            cmd.Parameters.AddWithValue("@p" & i, ParamValue(values(i)))
         Next
         Return cmd
+    End Function
+
+    ''' <summary>
+    ''' The value a parameter carries: Nothing, and a date left at Nothing (Date.MinValue), are NULL.
+    ''' </summary>
+    Friend Shared Function ParamValue(ByVal value As Object) As Object
+        If value Is Nothing OrElse (TypeOf value Is Date AndAlso CDate(value) = Date.MinValue) Then Return DBNull.Value
+        Return value
     End Function
 
     Public Function GetDataTableSQL(ByVal sql As String, ByVal ParamArray values() As Object) As DataTable

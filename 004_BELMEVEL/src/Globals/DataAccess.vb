@@ -9,8 +9,11 @@ Public Class DataAccess
         mParams.Clear()
     End Sub
 
+    ''' <summary>
+    ''' Nothing, and a date left at Nothing (Date.MinValue), go as NULL.
+    ''' </summary>
     Public Sub AddParam(ByVal name As String, ByVal value As Object)
-        mParams.Add(New SqlClient.SqlParameter(name, If(value, DBNull.Value)))
+        mParams.Add(New SqlClient.SqlParameter(name, DBMisc.ParamValue(value)))
     End Sub
 
     Private Function NewCommand(ByVal text As String, ByVal type As CommandType) As SqlClient.SqlCommand
