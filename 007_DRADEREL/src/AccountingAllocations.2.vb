@@ -10,13 +10,13 @@ Public Class AccountingAllocations
         TPLUSPLUS.DB.ExecuteNonQuery(GetSQLString())
     End Sub
 
-    Friend Function GetSQLString() As String
+    Friend Function GetSQLString() As SqlBatch
 
-        Dim sqlString As String = ""
+        Dim sqlString As New SqlBatch
 
         For Each acctAlloc As AccountingAllocation In Items
 
-            sqlString += String.Format(DRADERELQueries.ACCTALLOC, acctAlloc.VouchersID, acctAlloc.ID, acctAlloc.LedgerID, acctAlloc.Amount, acctAlloc.IsNormalCalculationSet) + Environment.NewLine
+            sqlString += SqlBatch.Format(DRADERELQueries.ACCTALLOC, acctAlloc.VouchersID, acctAlloc.ID, acctAlloc.LedgerID, acctAlloc.Amount, acctAlloc.IsNormalCalculationSet, acctAlloc.IsDeemedPositive) + Environment.NewLine
 
         Next
 

@@ -13,10 +13,10 @@ Public Class Addresses
         TPLUSPLUS.DB.ExecuteNonQuery(GetSQLString())
     End Sub
 
-    Friend Function GetSQLString() As String
-        Dim sqlString As String = ""
+    Friend Function GetSQLString() As SqlBatch
+        Dim sqlString As New SqlBatch
         For Each a As Address In Items
-            sqlString += String.Format(DRADERELQueries.VOUCHERADDRESS, a.VouchersID, a.Value, a.Index) + Environment.NewLine
+            sqlString += SqlBatch.Format(DRADERELQueries.VOUCHERADDRESS, a.VouchersID, a.Value, a.Index) + Environment.NewLine
         Next a
         Return sqlString
 

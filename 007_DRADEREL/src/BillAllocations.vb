@@ -21,10 +21,10 @@ Public Class BillAllocations
     Friend Sub Save(ByVal VoucherID As Int32, ByVal VouchersID As Int32, ByVal LedgerID As Int32)
         TPLUSPLUS.DB.ExecuteNonQuery(GetSQLString())
     End Sub
-    Friend Function GetSQLString() As String
-        Dim sqlString As String = ""
+    Friend Function GetSQLString() As SqlBatch
+        Dim sqlString As New SqlBatch
         For Each billalloc As BillAllocation In Items
-            sqlString += String.Format(DRADERELQueries.BILLALLOC, billalloc.VouchersID, billalloc.Name, billalloc.BillType, billalloc.BillCreditPeriod, billalloc.BillCreditPeriod, billalloc.Amount, billalloc.BillDate, billalloc.ForexAmount) + Environment.NewLine
+            sqlString += SqlBatch.Format(DRADERELQueries.BILLALLOC, billalloc.VouchersID, billalloc.Name, billalloc.BillType, billalloc.BillCreditPeriod, billalloc.BillCreditPeriod, billalloc.Amount, billalloc.BillDate, billalloc.ForexAmount) + Environment.NewLine
         Next
         Return sqlString
     End Function

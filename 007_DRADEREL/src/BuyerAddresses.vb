@@ -13,10 +13,10 @@ Public Class BuyerAddresses
         TPLUSPLUS.DB.ExecuteNonQuery(GetSQLString())
     End Sub
 
-    Friend Function GetSQLString() As String
-        Dim SQLString As String = ""
+    Friend Function GetSQLString() As SqlBatch
+        Dim SQLString As New SqlBatch
         For Each ba As BuyerAddress In Items
-            SQLString += String.Format(DRADERELQueries.BUYERADDRESS, ba.VouchersID, ba.BuyerAddress, ba.Index) + Environment.NewLine
+            SQLString += SqlBatch.Format(DRADERELQueries.BUYERADDRESS, ba.VouchersID, ba.BuyerAddress, ba.Index) + Environment.NewLine
         Next
         Return SQLString
     End Function

@@ -23,10 +23,10 @@ Public Class CategoryAllocations
         DB.ExecuteNonQuery(GetSQLString(CurrencyID, ConversionRate))
     End Sub
 
-    Friend Function GetSQLString(Optional ByVal CurrencyID As Int32 = 1, Optional ByVal ConversionRate As Decimal = 0) As String
-        Dim sqlString As String = ""
+    Friend Function GetSQLString(Optional ByVal CurrencyID As Int32 = 1, Optional ByVal ConversionRate As Decimal = 0) As SqlBatch
+        Dim sqlString As New SqlBatch
         For Each ca As CategoryAllocation In Items
-            sqlString += String.Format(DRADERELQueries.VOUCHERCATEGORY, ca.VouchersID, ca.Category, ca.Description, ca.TrackNegative, CurrencyID, ConversionRate, ca.IsNormalCalculationsSet) + Environment.NewLine
+            sqlString += SqlBatch.Format(DRADERELQueries.VOUCHERCATEGORY, ca.VouchersID, ca.Category, ca.Description, ca.TrackNegative, CurrencyID, ConversionRate, ca.IsNormalCalculationsSet) + Environment.NewLine
         Next
         Return sqlString
     End Function

@@ -33,6 +33,13 @@ Namespace Global.TPLUSPLUS
             End Using
         End Function
 
+        ''' <summary>
+        ''' Runs a batch with the values it carries as parameters.
+        ''' </summary>
+        Public Function ExecuteNonQuery(ByVal batch As Global.DRADEREL.SqlBatch) As Integer
+            Return ExecuteNonQuery(batch.Text, batch.Parameters)
+        End Function
+
         Public Function ExecuteScalar(ByVal sql As String, Optional ByVal parameters As IDictionary(Of String, Object) = Nothing) As Object
             Using cn As New SqlConnection(ConnectionString), cmd As New SqlCommand(sql, cn)
                 AddParameters(cmd, parameters)

@@ -1,58 +1,57 @@
 ''' <summary>
-''' The SQL the entity collections save their lines with. The constants are String.Format
-''' templates: the collections format each line's values into them (numbers as they are, text,
-''' dates, Booleans and enum names between quotes), one INSERT per line. The functions give the
+''' The SQL the entity collections save their lines with. The constants are SqlBatch.Format
+''' templates: @pN takes the line's Nth value as a parameter, one INSERT per line. The functions give the
 ''' SQL of the voucher-level look-ups for a voucher ID.
 ''' </summary>
 Public Module DRADERELQueries
 
-    ''' <summary>{0} VouchersID, {1} ID, {2} LedgerID, {3} Amount, {4} IsNormalCalculationSet.</summary>
-    Public Const ACCTALLOC As String = "INSERT INTO AccountingAllocations (VouchersID, ID, LedgerID, Amount, IsNormalCalculationSet) VALUES ({0}, {1}, {2}, {3}, '{4}')"
+    ''' <summary>@p0 VouchersID, @p1 ID, @p2 LedgerID, @p3 Amount, @p4 IsNormalCalculationSet, @p5 DeemedPositive (debit).</summary>
+    Public Const ACCTALLOC As String = "INSERT INTO AccountingAllocations (VouchersID, ID, LedgerID, Amount, IsNormalCalculationSet, DeemedPositive) VALUES (@p0, @p1, @p2, @p3, @p4, @p5)"
 
-    ''' <summary>{0} VouchersID, {1} address line, {2} index.</summary>
-    Public Const VOUCHERADDRESS As String = "INSERT INTO VoucherAddress (VouchersID, Address, [Index]) VALUES ({0}, '{1}', {2})"
+    ''' <summary>@p0 VouchersID, @p1 address line, @p2 index.</summary>
+    Public Const VOUCHERADDRESS As String = "INSERT INTO VoucherAddress (VouchersID, Address, [Index]) VALUES (@p0, @p1, @p2)"
 
-    ''' <summary>{0} VouchersID, {1} bill name, {2} bill type, {3} credit period, {5} amount, {6} bill date, {7} forex amount.</summary>
-    Public Const BILLALLOC As String = "INSERT INTO BillAllocations (VouchersID, Name, BillType, BillCreditPeriod, Amount, BillDate, ForexAmount) VALUES ({0}, '{1}', '{2}', '{3}', {5}, '{6}', {7})"
+    ''' <summary>@p0 VouchersID, @p1 bill name, @p2 bill type, @p3 credit period, @p5 amount, @p6 bill date, @p7 forex amount.</summary>
+    Public Const BILLALLOC As String = "INSERT INTO BillAllocations (VouchersID, Name, BillType, BillCreditPeriod, Amount, BillDate, ForexAmount) VALUES (@p0, @p1, @p2, @p3, @p5, @p6, @p7)"
 
-    ''' <summary>{0} VouchersID, {1} bill name, {2} bill type, {3} credit period, {4} amount.</summary>
-    Public Const BILLTAXALLOC As String = "INSERT INTO TaxBillAllocations (VouchersID, Name, BillType, CreditPeriod, Amount) VALUES ({0}, '{1}', '{2}', '{3}', {4})"
+    ''' <summary>@p0 VouchersID, @p1 bill name, @p2 bill type, @p3 credit period, @p4 amount.</summary>
+    Public Const BILLTAXALLOC As String = "INSERT INTO TaxBillAllocations (VouchersID, Name, BillType, CreditPeriod, Amount) VALUES (@p0, @p1, @p2, @p3, @p4)"
 
-    ''' <summary>{0} VouchersID, {1} address line, {2} index.</summary>
-    Public Const BUYERADDRESS As String = "INSERT INTO VoucherBuyerAddress (VouchersID, Address, [Index]) VALUES ({0}, '{1}', {2})"
+    ''' <summary>@p0 VouchersID, @p1 address line, @p2 index.</summary>
+    Public Const BUYERADDRESS As String = "INSERT INTO VoucherBuyerAddress (VouchersID, Address, [Index]) VALUES (@p0, @p1, @p2)"
 
-    ''' <summary>{0} VouchersID, {1} category, {2} description, {3} TrackNegative, {4} CurrencyID, {5} ConversionRate, {6} IsNormalCalculationsSet.</summary>
-    Public Const VOUCHERCATEGORY As String = "INSERT INTO CategoryAllocations (VouchersID, Category, Description, TrackNegative, CurrencyID, ConversionRate, IsNormalCalculationsSet) VALUES ({0}, '{1}', '{2}', '{3}', {4}, {5}, '{6}')"
+    ''' <summary>@p0 VouchersID, @p1 category, @p2 description, @p3 TrackNegative, @p4 CurrencyID, @p5 ConversionRate, @p6 IsNormalCalculationsSet.</summary>
+    Public Const VOUCHERCATEGORY As String = "INSERT INTO CategoryAllocations (VouchersID, Category, Description, TrackNegative, CurrencyID, ConversionRate, IsNormalCalculationsSet) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6)"
 
-    ''' <summary>{0} CategoryID, {1} VouchersID, {2} ID, {3} Amount, {4} CurrencyID, {5} ConversionRate, {6} DeemedPositive, {7} IsNormalCalculationsSet.</summary>
-    Public Const CCALLOC As String = "INSERT INTO CostCentreAllocation (CategoryID, VouchersID, ID, Amount, CurrencyID, ConversionRate, DeemedPositive, IsNormalCalculationsSet) VALUES ({0}, {1}, {2}, {3}, {4}, {5}, '{6}', '{7}')"
+    ''' <summary>@p0 CategoryID, @p1 VouchersID, @p2 ID, @p3 Amount, @p4 CurrencyID, @p5 ConversionRate, @p6 DeemedPositive, @p7 IsNormalCalculationsSet.</summary>
+    Public Const CCALLOC As String = "INSERT INTO CostCentreAllocation (CategoryID, VouchersID, ID, Amount, CurrencyID, ConversionRate, DeemedPositive, IsNormalCalculationsSet) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7)"
 
-    ''' <summary>{0} InventoryID, {1} from date, {2} to date, {3} description, {4} code.</summary>
-    Public Const EXCISEALLOC As String = "INSERT INTO ExciseAllocations (InventoryID, FromDate, ToDate, Description, Code) VALUES ({0}, '{1}', '{2}', '{3}', '{4}');"
+    ''' <summary>@p0 InventoryID, @p1 from date, @p2 to date, @p3 description, @p4 code.</summary>
+    Public Const EXCISEALLOC As String = "INSERT INTO ExciseAllocations (InventoryID, FromDate, ToDate, Description, Code) VALUES (@p0, @p1, @p2, @p3, @p4);"
 
-    ''' <summary>{0} LedgerID, {1} VouchersID, {2} ID, {3} bill type, {4} name, {5} amount.</summary>
-    Public Const INTERESTCOLLECTION As String = "INSERT INTO InterestCollections (LedgerID, VouchersID, ID, BillType, Name, Amount) VALUES ({0}, {1}, {2}, '{3}', '{4}', {5})"
+    ''' <summary>@p0 LedgerID, @p1 VouchersID, @p2 ID, @p3 bill type, @p4 name, @p5 amount.</summary>
+    Public Const INTERESTCOLLECTION As String = "INSERT INTO InterestCollections (LedgerID, VouchersID, ID, BillType, Name, Amount) VALUES (@p0, @p1, @p2, @p3, @p4, @p5)"
 
-    ''' <summary>{0} LedgerID, {1} VouchersID, {2} ID, {3} ReferenceID, {4} Amount, {5} batch lines, {6} accounting lines, {7} VAT classification, {8} ReferenceAllocation, {9} AdditionalCost.</summary>
-    Public Const INVENTORYALLOC As String = "INSERT INTO InventoryAllocation (LedgerID, VouchersID, ID, ReferenceID, Amount, BatchAllocationsCount, AccountingAllocationsCount, VatClassification, ReferenceAllocation, AdditionalCost) VALUES ({0}, {1}, {2}, {3}, {4}, {5}, {6}, {7}, {8}, {9})"
+    ''' <summary>@p0 LedgerID, @p1 VouchersID, @p2 ID, @p3 ReferenceID, @p4 Amount, @p5 batch lines, @p6 accounting lines, @p7 VAT classification, @p8 ReferenceAllocation, @p9 AdditionalCost.</summary>
+    Public Const INVENTORYALLOC As String = "INSERT INTO InventoryAllocation (LedgerID, VouchersID, ID, ReferenceID, Amount, BatchAllocationsCount, AccountingAllocationsCount, VatClassification, ReferenceAllocation, AdditionalCost) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9)"
 
-    ''' <summary>{0} VouchersID, {1} delivery note, {2} index.</summary>
-    Public Const INVOICEDELNOTES As String = "INSERT INTO InvoiceDelNotes (VouchersID, ShipDeliveryNote, [Index]) VALUES ({0}, '{1}', {2})"
+    ''' <summary>@p0 VouchersID, @p1 delivery note, @p2 index.</summary>
+    Public Const INVOICEDELNOTES As String = "INSERT INTO InvoiceDelNotes (VouchersID, ShipDeliveryNote, [Index]) VALUES (@p0, @p1, @p2)"
 
-    ''' <summary>{0} VouchersID, {1} ID, {2} purchase order number, {3} index.</summary>
-    Public Const INVOICEORDERLISTS As String = "INSERT INTO InvoiceOrderList (VouchersID, ID, PurchaseOrderNo, [Index]) VALUES ({0}, {1}, '{2}', {3})"
+    ''' <summary>@p0 VouchersID, @p1 ID, @p2 purchase order number, @p3 index.</summary>
+    Public Const INVOICEORDERLISTS As String = "INSERT INTO InvoiceOrderList (VouchersID, ID, PurchaseOrderNo, [Index]) VALUES (@p0, @p1, @p2, @p3)"
 
-    ''' <summary>{0} VouchersID, {1} ID, {2} quotation number, {3} index.</summary>
-    Public Const INVOICEQUOTATIONLISTS As String = "INSERT INTO InvoiceQuotationList (VouchersID, ID, QuotationNo, [Index]) VALUES ({0}, {1}, '{2}', {3})"
+    ''' <summary>@p0 VouchersID, @p1 ID, @p2 quotation number, @p3 index.</summary>
+    Public Const INVOICEQUOTATIONLISTS As String = "INSERT INTO InvoiceQuotationList (VouchersID, ID, QuotationNo, [Index]) VALUES (@p0, @p1, @p2, @p3)"
 
-    ''' <summary>{0} VouchersID, {1} order terms, {2} index.</summary>
-    Public Const ORDERTERMS As String = "INSERT INTO VouchersOrdTerms (VouchersID, OrderTerms, [Index]) VALUES ({0}, '{1}', {2})"
+    ''' <summary>@p0 VouchersID, @p1 order terms, @p2 index.</summary>
+    Public Const ORDERTERMS As String = "INSERT INTO VouchersOrdTerms (VouchersID, OrderTerms, [Index]) VALUES (@p0, @p1, @p2)"
 
-    ''' <summary>{0} ID, {1} serial number, {2} index.</summary>
-    Public Const SERIALNUMBER As String = "INSERT INTO BatchSerialNumbers (ID, Name, [Index]) VALUES ({0}, '{1}', {2})"
+    ''' <summary>@p0 ID, @p1 serial number, @p2 index.</summary>
+    Public Const SERIALNUMBER As String = "INSERT INTO BatchSerialNumbers (ID, Name, [Index]) VALUES (@p0, @p1, @p2)"
 
-    ''' <summary>{0} the user's description.</summary>
-    Public Const USERDESCRIPTION As String = "INSERT INTO UserDescriptions (UserDescription) VALUES ('{0}')"
+    ''' <summary>@p0 the user's description.</summary>
+    Public Const USERDESCRIPTION As String = "INSERT INTO UserDescriptions (UserDescription) VALUES (@p0)"
 
     ''' <summary>
     ''' The condition (after WHERE) selecting the inventory lines of a voucher.

@@ -29,10 +29,10 @@ Public Class ExciseAllocations
         DB.ExecuteNonQuery(GetSQLString())
     End Sub
 
-    Friend Function GetSQLString() As String
-        Dim sqlString As String = ""
+    Friend Function GetSQLString() As SqlBatch
+        Dim sqlString As New SqlBatch
         For Each excise As ExciseAllocation In Items
-            sqlString &= String.Format(DRADERELQueries.EXCISEALLOC, excise.InventoryID, excise.FromDate, excise.ToDate, excise.Description, excise.Code)
+            sqlString &= SqlBatch.Format(DRADERELQueries.EXCISEALLOC, excise.InventoryID, excise.FromDate, excise.ToDate, excise.Description, excise.Code)
         Next
         Return sqlString
     End Function

@@ -18,10 +18,10 @@ Public Class InterestCollections
     End Sub
 
 
-    Friend Function GetSQLString() As String
-        Dim sqlString As String = ""
+    Friend Function GetSQLString() As SqlBatch
+        Dim sqlString As New SqlBatch
         For Each intColl As InterestCollection In Items
-            sqlString += String.Format(DRADERELQueries.INTERESTCOLLECTION, intColl.LedgerID, intColl.VouchersID, intColl.ID, intColl.Billtype, intColl.Name, intColl.Amount) + Environment.NewLine
+            sqlString += SqlBatch.Format(DRADERELQueries.INTERESTCOLLECTION, intColl.LedgerID, intColl.VouchersID, intColl.ID, intColl.Billtype, intColl.Name, intColl.Amount) + Environment.NewLine
         Next
         Return sqlString
     End Function

@@ -70,10 +70,10 @@ Public Class InventoryAllocations
         End Get
     End Property
 
-    Friend Function GetSQLString() As String
-        Dim sqlString As String = ""
+    Friend Function GetSQLString() As SqlBatch
+        Dim sqlString As New SqlBatch
         For Each invAlloc As InventoryAllocation In Items
-            sqlString += String.Format(DRADERELQueries.INVENTORYALLOC, invAlloc.LedgerID, invAlloc.VouchersID, invAlloc.ID, invAlloc.ReferenceID, invAlloc.Amount, invAlloc.BatchAllocations.Count, invAlloc.AccountingAllocations.Count, invAlloc.VatClassification, invAlloc.ReferenceAllocation, invAlloc.AdditionalCost) + Environment.NewLine
+            sqlString += SqlBatch.Format(DRADERELQueries.INVENTORYALLOC, invAlloc.LedgerID, invAlloc.VouchersID, invAlloc.ID, invAlloc.ReferenceID, invAlloc.Amount, invAlloc.BatchAllocations.Count, invAlloc.AccountingAllocations.Count, invAlloc.VatClassification, invAlloc.ReferenceAllocation, invAlloc.AdditionalCost) + Environment.NewLine
         Next
         Return sqlString
     End Function

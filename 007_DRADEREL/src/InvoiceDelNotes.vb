@@ -13,10 +13,10 @@ Public Class InvoiceDelNotes
         TPLUSPLUS.DB.ExecuteNonQuery(GetSQLString())
     End Sub
 
-    Friend Function GetSQLString() As String
-        Dim sqlString As String = ""
+    Friend Function GetSQLString() As SqlBatch
+        Dim sqlString As New SqlBatch
         For Each invDelNote As InvoiceDelNote In Items
-            sqlString += String.Format(DRADERELQueries.INVOICEDELNOTES, invDelNote.VouchersID, invDelNote.ShipDeliveryNote, invDelNote.Index) + Environment.NewLine
+            sqlString += SqlBatch.Format(DRADERELQueries.INVOICEDELNOTES, invDelNote.VouchersID, invDelNote.ShipDeliveryNote, invDelNote.Index) + Environment.NewLine
         Next
         Return sqlString
     End Function

@@ -13,10 +13,10 @@ Public Class InvoiceOrderLists
         TPLUSPLUS.DB.ExecuteNonQuery(GetSQLString())
     End Sub
 
-    Friend Function GetSQLString() As String
-        Dim sqlString As String = ""
+    Friend Function GetSQLString() As SqlBatch
+        Dim sqlString As New SqlBatch
         For Each invordlist As InvoiceOrderList In Items
-            sqlString += String.Format(DRADERELQueries.INVOICEORDERLISTS, invordlist.VouchersID, invordlist.ID, invordlist.PurchaseOrderNo,
+            sqlString += SqlBatch.Format(DRADERELQueries.INVOICEORDERLISTS, invordlist.VouchersID, invordlist.ID, invordlist.PurchaseOrderNo,
                         invordlist.Index) + Environment.NewLine
         Next
         Return sqlString

@@ -12,10 +12,10 @@ Public Class InvoiceQuotationLists
         'Delete and add new collection
         TPLUSPLUS.DB.ExecuteNonQuery(GetSQLString())
     End Sub
-    Friend Function GetSQLString() As String
-        Dim sqlString As String = ""
+    Friend Function GetSQLString() As SqlBatch
+        Dim sqlString As New SqlBatch
         For Each invOrderList As InvoiceQuotationList In Items
-            sqlString += String.Format(DRADERELQueries.INVOICEQUOTATIONLISTS, invOrderList.VouchersID, invOrderList.ID, invOrderList.QuotationNo, invOrderList.Index) + Environment.NewLine
+            sqlString += SqlBatch.Format(DRADERELQueries.INVOICEQUOTATIONLISTS, invOrderList.VouchersID, invOrderList.ID, invOrderList.QuotationNo, invOrderList.Index) + Environment.NewLine
         Next
 
         Return sqlString

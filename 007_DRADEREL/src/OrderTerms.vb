@@ -13,10 +13,10 @@ Public Class OrderTerms
         TPLUSPLUS.DB.ExecuteNonQuery(GetSQLString())
     End Sub
 
-    Friend Function GetSQLString() As String
-        Dim sqlString As String = ""
+    Friend Function GetSQLString() As SqlBatch
+        Dim sqlString As New SqlBatch
         For Each ot As OrderTerm In Items
-            sqlString += String.Format(DRADERELQueries.ORDERTERMS, ot.VouchersID, ot.OrderTerms, ot.Index) + Environment.NewLine
+            sqlString += SqlBatch.Format(DRADERELQueries.ORDERTERMS, ot.VouchersID, ot.OrderTerms, ot.Index) + Environment.NewLine
         Next
         Return sqlString
     End Function

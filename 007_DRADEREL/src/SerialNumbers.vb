@@ -33,10 +33,10 @@ Public Class SerialNumbers
         Next
     End Sub
 
-    Friend Function GetSQLString() As String
-        Dim sqlString As String = ""
+    Friend Function GetSQLString() As SqlBatch
+        Dim sqlString As New SqlBatch
         For Each sl As SerialNumber In Items
-            sqlString += String.Format(DRADERELQueries.SERIALNUMBER, sl.ID, sl.Name, sl.Index) + Environment.NewLine
+            sqlString += SqlBatch.Format(DRADERELQueries.SERIALNUMBER, sl.ID, sl.Name, sl.Index) + Environment.NewLine
         Next
         Return sqlString
     End Function

@@ -15,10 +15,10 @@ Public Class TaxBillAllocations
         TPLUSPLUS.DB.ExecuteNonQuery(GetSQLString())
     End Sub
 
-    Friend Function GetSQLString() As String
-        Dim Sqlstring As String = ""
+    Friend Function GetSQLString() As SqlBatch
+        Dim Sqlstring As New SqlBatch
         For Each TaxBillAlloc As TaxBillAllocation In Items
-            Sqlstring += String.Format(DRADERELQueries.BILLTAXALLOC, TaxBillAlloc.VouchersID, TaxBillAlloc.Name, TaxBillAlloc.BillType,
+            Sqlstring += SqlBatch.Format(DRADERELQueries.BILLTAXALLOC, TaxBillAlloc.VouchersID, TaxBillAlloc.Name, TaxBillAlloc.BillType,
                         TaxBillAlloc.CreditPeriodString, TaxBillAlloc.Amount) + Environment.NewLine
         Next
         Return Sqlstring

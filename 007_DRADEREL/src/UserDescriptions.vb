@@ -13,10 +13,10 @@ Public Class UserDescriptions
         TPLUSPLUS.DB.ExecuteNonQuery(GetSQLString())
     End Sub
 
-    Friend Function GetSQLString() As String
-        Dim sqlString As String = ""
+    Friend Function GetSQLString() As SqlBatch
+        Dim sqlString As New SqlBatch
         For Each ud As UserDescription In Items
-            sqlString += String.Format(DRADERELQueries.USERDESCRIPTION, ud.UserDescription) + Environment.NewLine
+            sqlString += SqlBatch.Format(DRADERELQueries.USERDESCRIPTION, ud.UserDescription) + Environment.NewLine
         Next
         Return sqlString
     End Function
