@@ -84,7 +84,13 @@ Public Class AccountingAllocation
 
     Public Sub New(ByVal tagName As String)
         MyBase.New()
+        mTagName = tagName
     End Sub
+
+    ''' <summary>
+    ''' The element an accounting line is written as when no other tag was given.
+    ''' </summary>
+    Public Const DefaultTagName As String = "ACCOUNTINGALLOCATION"
 #Region "Properties"
     Public Property Amount() As Decimal Implements IAccountingAllocation.Amount
         Get
@@ -341,7 +347,8 @@ Public Class AccountingAllocation
     ''' here needs matching reading there.
     ''' </summary>
     Public Overrides Function GetXML() As String
-        Return Nothing
+        Dim tag As String = If(String.IsNullOrEmpty(mTagName), DefaultTagName, mTagName)
+        Return "<" & tag & ">" & FormatXMLValue("LEDGERID", LedgerID) & FormatXMLValue("LEDGERNAME", LedgerName) & FormatXMLValue("AMOUNT", Amount) & FormatXMLValue("ISDEEMEDPOSITIVE", IsDeemedPositive) & FormatXMLValue("NARRATION", Narration) & "</" & tag & ">"
     End Function
 
     ''' <summary>
@@ -349,7 +356,13 @@ Public Class AccountingAllocation
     ''' carry every prefix the document uses.
     ''' </summary>
     Public Overrides Function LoadXML(ByVal nav As System.Xml.XPath.XPathNavigator, ByVal nsmgr As System.Xml.XmlNamespaceManager) As Boolean
-        Return False
+        mTagName = nav.Name
+        LedgerID = CInt(GetXMLTag(nav, "LEDGERID", 0, nsmgr))
+        LedgerName = CStr(GetXMLTag(nav, "LEDGERNAME", "", nsmgr))
+        Amount = CDec(GetXMLTag(nav, "AMOUNT", 0D, nsmgr))
+        IsDeemedPositive = CBool(GetXMLTag(nav, "ISDEEMEDPOSITIVE", False, nsmgr))
+        Narration = CStr(GetXMLTag(nav, "NARRATION", "", nsmgr))
+        Return True
     End Function
 
     ''' <summary>

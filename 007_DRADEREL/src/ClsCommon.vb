@@ -10,11 +10,27 @@ Public Class ClsCommon
     ''' the error and returns False.
     ''' </summary>
     Public Shared Function ExecNonQueryTran(ByVal sql As String) As Boolean
+        Return ExecNonQueryTran(sql, Nothing)
+    End Function
+
+    ''' <summary>
+    ''' The same, for a batch with the values it takes as parameters.
+    ''' </summary>
+    Public Shared Function ExecNonQueryTran(ByVal batch As SqlBatch) As Boolean
+        Return ExecNonQueryTran(batch.Text, batch.Parameters)
+    End Function
+
+    Private Shared Function ExecNonQueryTran(ByVal sql As String, ByVal parameters As Dictionary(Of String, Object)) As Boolean
         Using cn As New SqlConnection(TPLUSPLUS.DB.ConnectionString)
             cn.Open()
             Dim tran As SqlTransaction = cn.BeginTransaction()
             Try
                 Using cmd As New SqlCommand(sql, cn, tran)
+                    If parameters IsNot Nothing Then
+                        For Each p As KeyValuePair(Of String, Object) In parameters
+                            cmd.Parameters.AddWithValue(p.Key, If(p.Value, DBNull.Value))
+                        Next
+                    End If
                     cmd.ExecuteNonQuery()
                 End Using
                 tran.Commit()

@@ -11,4 +11,9 @@ Public Class ClsEventLogger
         Return sql
     End Function
 
+    Public Shared Function GetEventDetails(ByVal batch As SqlBatch) As SqlBatch
+        Trace.WriteLine("DRADEREL: " & batch.Text)
+        Return batch
+    End Function
+
 End Class

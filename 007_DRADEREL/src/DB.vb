@@ -60,9 +60,10 @@ Namespace Global.TPLUSPLUS
         ''' <summary>
         ''' The whole result of a batch, one table per result set.
         ''' </summary>
-        Public Function FillDataSet(ByVal sql As String) As DataSet
+        Public Function FillDataSet(ByVal sql As String, Optional ByVal parameters As IDictionary(Of String, Object) = Nothing) As DataSet
             Dim ds As New DataSet
             Using da As New SqlDataAdapter(sql, ConnectionString)
+                AddParameters(da.SelectCommand, parameters)
                 da.Fill(ds)
             End Using
             Return ds

@@ -52,7 +52,8 @@ Public Class Voucher
     'Raise Event, Give cross call to a Frined Class
     Friend Sub FirePropertyChanged(ByVal sender As Object, ByVal propertyName As String)
         ' Listeners always receive this voucher as sender; the sender argument passed in is not
-        ' forwarded.
+        ' forwarded. Between BeginUpdate and EndUpdate no notice is raised.
+        If m_Updating Then Return
         RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs(propertyName))
     End Sub
 
@@ -107,6 +108,12 @@ Public Class Voucher
     Private _IsItemInvoice As Boolean
 
     Private m_View As IVoucherView
+    Private m_Updating As Boolean
+
+    ''' <summary>
+    ''' The columns of the voucher's Vouchers row (also its XML tags) and the properties they hold.
+    ''' </summary>
+    Private Shared ReadOnly HeaderColumns As String(,) = {{"VoucherTypesID", "VoucherTypeID"}, {"VoucherClassID", "VoucherClassID"}, {"VoucherNumber", "VoucherNumber"}, {"VoucherDate", "VoucherDate"}, {"Reference", "Reference"}, {"Narration", "Narration"}, {"PartyLedgerID", "PartyLedgerID"}, {"PartyName", "PartyName"}, {"Amount", "Amount"}, {"ForexAmount", "ForexAmount"}, {"IsCancelled", "IsCancelled"}, {"IsOptional", "IsOptional"}, {"IsPostDated", "IsPostDated"}, {"EnteredBy", "EnteredBy"}, {"ChequeNumber", "ChequeNumber"}, {"Guid", "Guid"}}
     ' Looks up transaction classes by name (GetVoucherTypeAbbr).
     Private eClass As New SqlTableQuery
     Private m_Action As String
@@ -121,17 +128,17 @@ Public Class Voucher
     Public Sub New(ByVal view As VoucherView, ByVal row As System.Data.DataRow)
         ' Neither the view nor the row is kept. View is therefore Nothing for a voucher made this
         ' way, and the view-based checks return False.
-        MyBase.New(Nothing)
+        MyBase.New(Nothing, Nothing)
     End Sub
 
     Public Sub New(ByVal view As VoucherView)
-        MyBase.New(Nothing)
+        MyBase.New(Nothing, Nothing)
         ' The view kept here is what View and GetView return and what the exact-type checks in
         ' UseForExciseTraderInvoice and UseForProcessJournal test.
         Me.m_View = view
     End Sub
     Public Sub New()
-        MyBase.New(Nothing)
+        MyBase.New(Nothing, Nothing)
     End Sub
 
 #End Region
@@ -1735,12 +1742,92 @@ Public Class Voucher
 
 #Region "Methods"
 
+    ''' <summary>
+    ''' The voucher as a VOUCHER element: its header values (tags named as the Vouchers columns),
+    ''' its accounting lines, then the UDF and other tags.
+    ''' </summary>
     Public Overrides Function GetXML() As String Implements IVoucher.GetXML
-        Return Nothing
+        Dim sb As New System.Text.StringBuilder("<VOUCHER>")
+        For i As Integer = 0 To HeaderColumns.GetUpperBound(0)
+            Dim value As Object = GetType(Voucher).GetProperty(HeaderColumns(i, 1)).GetValue(Me, Nothing)
+            If value IsNot Nothing Then sb.Append(New System.Xml.Linq.XElement(HeaderColumns(i, 0), value).ToString())
+        Next
+        If aAccountingAllocations IsNot Nothing Then sb.Append(aAccountingAllocations.GetXML())
+        sb.Append(GetUDFAndOtherTags())
+        Return sb.Append("</VOUCHER>").ToString()
     End Function
 
+    ''' <summary>
+    ''' Reads a VOUCHER element written by GetXML: header values, and each accounting line added
+    ''' to the voucher's lines. False when a line does not load.
+    ''' </summary>
     Public Overrides Function LoadXML(ByVal nav As System.Xml.XPath.XPathNavigator, ByVal nsmgr As System.Xml.XmlNamespaceManager) As Boolean Implements IVoucher.LoadXML
-        Return False
+        Dim itr As System.Xml.XPath.XPathNodeIterator = nav.SelectChildren(System.Xml.XPath.XPathNodeType.Element)
+        BeginUpdate()
+        Try
+            While itr.MoveNext()
+                If itr.Current.Name = AccountingAllocation.DefaultTagName Then
+                    Dim aa As New AccountingAllocation
+                    If Not aa.LoadXML(itr.Current, nsmgr) Then Return False
+                    GetAccountingAllocations().Add(aa)
+                Else
+                    For i As Integer = 0 To HeaderColumns.GetUpperBound(0)
+                        If HeaderColumns(i, 0) = itr.Current.Name Then SetHeaderValue(HeaderColumns(i, 1), itr.Current.Value)
+                    Next
+                End If
+            End While
+        Finally
+            EndUpdate()
+        End Try
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' The saved voucher with that ID, as the class it was saved as, with its accounting lines;
+    ''' Nothing when there is no such voucher.
+    ''' </summary>
+    Public Shared Function GetVoucher(ByVal id As Integer) As Voucher
+        Dim key As New Dictionary(Of String, Object) From {{"@VouchersID", id}}
+        Dim header As DataTable = TPLUSPLUS.DB.FillDataSet("SELECT * FROM Vouchers WHERE VouchersID = @VouchersID", key).Tables(0)
+        If header.Rows.Count = 0 Then Return Nothing
+        Dim entityType As Type = GetType(Voucher).Assembly.GetType(GetType(Voucher).Namespace & "." & Convert.ToString(header.Rows(0)("EntityType")))
+        Dim v As Voucher = CType(Activator.CreateInstance(If(entityType, GetType(Voucher))), Voucher)
+        v.BeginUpdate()
+        v.ID = id
+        For i As Integer = 0 To HeaderColumns.GetUpperBound(0)
+            If Not IsDBNull(header.Rows(0)(HeaderColumns(i, 0))) Then v.SetHeaderValue(HeaderColumns(i, 1), header.Rows(0)(HeaderColumns(i, 0)))
+        Next
+        For Each line As DataRow In TPLUSPLUS.DB.FillDataSet("SELECT * FROM AccountingAllocations WHERE VouchersID = @VouchersID ORDER BY AccountingAllocationsID", key).Tables(0).Rows
+            Dim aa As New AccountingAllocation
+            aa.ID = CInt(line("ID"))
+            aa.LedgerID = CInt(line("LedgerID"))
+            aa.Amount = CDec(line("Amount"))
+            aa.IsDeemedPositive = CBool(line("DeemedPositive"))
+            aa.IsNormalCalculationSet = CBool(line("IsNormalCalculationSet"))
+            v.GetAccountingAllocations().Add(aa)
+        Next
+        v.EndUpdate()
+        Return v
+    End Function
+
+    ''' <summary>
+    ''' Sets a header property from a stored value (a database value or XML text, read with the
+    ''' invariant culture).
+    ''' </summary>
+    Private Sub SetHeaderValue(ByVal propertyName As String, ByVal value As Object)
+        Dim p As Reflection.PropertyInfo = GetType(Voucher).GetProperty(propertyName)
+        p.SetValue(Me, Convert.ChangeType(value, p.PropertyType, Globalization.CultureInfo.InvariantCulture), Nothing)
+    End Sub
+
+    ''' <summary>
+    ''' The voucher's accounting lines, made (empty, belonging to this voucher) on first use.
+    ''' </summary>
+    Friend Function GetAccountingAllocations() As AccountingAllocations
+        If aAccountingAllocations Is Nothing Then
+            aAccountingAllocations = New AccountingAllocations
+            aAccountingAllocations.ParentVoucher = Me
+        End If
+        Return aAccountingAllocations
     End Function
 
     Protected Overridable Function GetUDFAndOtherTags() As String
@@ -1748,23 +1835,40 @@ Public Class Voucher
     End Function
 
     'Save the Data, Basically Make Modifications in the Database
+    ''' <summary>
+    ''' Throws ApplicationException (the first error) when IsValid refuses the voucher. A new
+    ''' voucher first gets its Vouchers row and ID; the header and its lines are then written in
+    ''' one transaction (SaveToVouchers), the lines replacing those saved before.
+    ''' </summary>
     Public Overrides Sub Save() Implements IVoucher.Save
-
+        If Not IsValid() Then Throw New ApplicationException(GetFirstError())
+        If ID = 0 Then ID = CInt(TPLUSPLUS.DB.ExecuteScalar("INSERT INTO Vouchers (VoucherTypesID) VALUES (@VoucherTypesID); SELECT SCOPE_IDENTITY()", New Dictionary(Of String, Object) From {{"@VoucherTypesID", VoucherTypeID}}))
+        If Not SaveToVouchers() Then Throw New ApplicationException("The voucher could not be saved.")
     End Sub
 
+    ''' <summary>
+    ''' Removes the voucher and its lines from the database; ApplicationException when that fails.
+    ''' </summary>
     <Description("")> _
 Public Overrides Sub Delete() Implements IVoucher.Delete
-
+        If Not InternalDelete(False) Then Throw New ApplicationException("The voucher could not be deleted.")
     End Sub
 
 #Region "Begin Update and End Update"
 
+    ''' <summary>
+    ''' Holds back change notices while many properties are set (loading).
+    ''' </summary>
     Public Sub BeginUpdate() Implements IVoucher.BeginUpdate
-
+        m_Updating = True
     End Sub
 
+    ''' <summary>
+    ''' Ends BeginUpdate with one notice that every property may have changed.
+    ''' </summary>
     Public Sub EndUpdate() Implements IVoucher.EndUpdate
-
+        m_Updating = False
+        FirePropertyChanged(String.Empty)
     End Sub
 #End Region
 
@@ -2015,7 +2119,11 @@ Public Overrides Sub Delete() Implements IVoucher.Delete
 
     End Sub
 
+    ''' <summary>
+    ''' The base voucher has no rule of its own; the voucher classes add theirs.
+    ''' </summary>
     Public Overrides Function IsValid() As Boolean Implements IVoucher.IsValid
+        Return True
     End Function
 
     ''' <summary>
@@ -2043,7 +2151,7 @@ Public Overrides Sub Delete() Implements IVoucher.Delete
     End Function
 
     Private Function InternalDelete(ByVal bUpdateVoucherNumbers As Boolean) As Boolean
-
+        Return DeleteSQL(bUpdateVoucherNumbers)
     End Function
 
     ''' <summary>
@@ -2080,11 +2188,30 @@ Public Overrides Sub Delete() Implements IVoucher.Delete
     End Operator
 #End Region
 
-    Friend Function GetSQL() As String
-
+    ''' <summary>
+    ''' The save batch of a voucher that has its ID: its Vouchers row updated, its saved lines
+    ''' removed and its accounting lines inserted.
+    ''' </summary>
+    Friend Function GetSQL() As SqlBatch
+        Dim values As New List(Of Object) From {ID, Me.GetType().Name}
+        Dim columns As String = "EntityType = @p1"
+        For i As Integer = 0 To HeaderColumns.GetUpperBound(0)
+            columns &= ", " & HeaderColumns(i, 0) & " = @p" & values.Count
+            values.Add(GetType(Voucher).GetProperty(HeaderColumns(i, 1)).GetValue(Me, Nothing))
+        Next
+        Dim sql As SqlBatch = SqlBatch.Format("UPDATE Vouchers SET " & columns & " WHERE VouchersID = @p0", values.ToArray()) + Environment.NewLine
+        sql += SqlBatch.Format("DELETE FROM AccountingAllocations WHERE VouchersID = @p0", ID) + Environment.NewLine
+        For Each aa As AccountingAllocation In GetAccountingAllocations()
+            aa.ParentVoucher = Me
+        Next
+        Return sql + aAccountingAllocations.GetSQLString()
     End Function
 
+    ''' <summary>
+    ''' Deletes the voucher's lines and its Vouchers row in one transaction; True when done.
+    ''' </summary>
     Private Function DeleteSQL(ByVal bUpdateVoucherNumbers As Boolean) As Boolean
+        Return ClsCommon.ExecNonQueryTran(ClsEventLogger.GetEventDetails(SqlBatch.Format("DELETE FROM AccountingAllocations WHERE VouchersID = @p0" & Environment.NewLine & "DELETE FROM Vouchers WHERE VouchersID = @p0", ID)))
     End Function
 
 

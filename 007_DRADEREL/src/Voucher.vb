@@ -29,6 +29,7 @@ Imports Extension
     ''' </summary>
     Public ReadOnly Property LIST_ACCOUNTINGALLOCATIONS() As IAccountingAllocations Implements IGeneralVoucher.LIST_ACCOUNTINGALLOCATIONS
         Get
+            If mAccountingAllocations Is Nothing Then mAccountingAllocations = GetAccountingAllocations()
             Return mAccountingAllocations
         End Get
     End Property
@@ -46,17 +47,34 @@ Imports Extension
         Return mainstr
     End Function
     Public Overrides Function LoadXML(ByVal nav As System.Xml.XPath.XPathNavigator, ByVal nsmgr As System.Xml.XmlNamespaceManager) As Boolean
-        Return False
+        Return MyBase.LoadXML(nav, nsmgr)
     End Function
     Public Overrides Function IsValid() As Boolean
-        Return False
+        Return InternalIsValid()
     End Function
+    ''' <summary>
+    ''' The voucher's amount is its debit total.
+    ''' </summary>
     Public Overrides Sub Save()
+        Amount = GetTotalAmount()
+        MyBase.Save()
     End Sub
     Public Sub Dispose()
     End Sub
+    ''' <summary>
+    ''' An entry needs two ledgers at least, and its debits must equal its credits; the error
+    ''' (ErrorCases name) goes to ErrorMessages.
+    ''' </summary>
     Private Function InternalIsValid() As Boolean
         Dim allok As Boolean = False
+        ErrorMessages = New ArrayList
+        If LIST_ACCOUNTINGALLOCATIONS.Count < 2 Then
+            ErrorMessages.Add(ErrorCases.AtleastTwoLedgersShouldExistInAnEntry.ToString())
+        ElseIf LIST_ACCOUNTINGALLOCATIONS.TotalAmount(True) <> LIST_ACCOUNTINGALLOCATIONS.TotalAmount(False) Then
+            ErrorMessages.Add(ErrorCases.VoucherTotalsDoNotMatch.ToString())
+        Else
+            allok = True
+        End If
         Return allok
     End Function
     Private Function ValidateExciseManufacturingRules() As Boolean
@@ -67,7 +85,7 @@ Imports Extension
     Private Sub StoreCurrencyValues()
     End Sub
     Private Function GetTotalAmount() As Decimal
-        Return Nothing
+        Return LIST_ACCOUNTINGALLOCATIONS.TotalAmount(True)
     End Function
     Private Function IsForexVoucher() As Boolean
         Return False

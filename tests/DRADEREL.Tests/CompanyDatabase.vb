@@ -3,8 +3,8 @@ Imports System.Data.SqlClient
 
 ''' <summary>
 ''' The database stand-in (stubs/SqlServer/start.sh) on its own port with a fresh data folder,
-''' a company database opened as the session's active company (CompanyAccount.CurrentCompany),
-''' stopped afterwards.
+''' a company database made by the program's schema script (010 Database/Company.sql) and opened
+''' as the session's active company (CompanyAccount.CurrentCompany), stopped afterwards.
 ''' </summary>
 Public Class CompanyDatabase
     Implements IDisposable
@@ -13,6 +13,7 @@ Public Class CompanyDatabase
     Public Const Name As String = "DradTest"
     Private ReadOnly mDataFolder As String = Path.Combine(Path.GetTempPath(), "drad-tests-sql-" & Guid.NewGuid().ToString("N"))
     Private mCompanies As CompanyCollection
+    Private mSchemaScript As String
 
     Public Sub New()
         Dim dir As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
@@ -20,6 +21,7 @@ Public Class CompanyDatabase
             dir = dir.Parent
         End While
         If dir Is Nothing Then Throw New FileNotFoundException("stubs/SqlServer/start.sh")
+        mSchemaScript = Path.Combine(dir.FullName, "010_BELMEVEL", "src", "Database", "Company.sql")
         Dim psi As New ProcessStartInfo("bash", """" & Path.Combine(dir.FullName, "stubs", "SqlServer", "start.sh") & """ " & Port & " """ & mDataFolder & """")
         psi.UseShellExecute = False
         psi.RedirectStandardOutput = True
@@ -40,11 +42,8 @@ Public Class CompanyDatabase
 
     Private Sub CreateAndOpen()
         Execute("master", "CREATE DATABASE " & Name)
-        Execute(Name, "CREATE TABLE Users (UserID INT PRIMARY KEY, Username NVARCHAR(100), Password NVARCHAR(100), Admin NVARCHAR(1), Authentication INT)",
-                "CREATE TABLE tblActiveUsers (UserID INT, HostName NVARCHAR(100))",
-                "CREATE TABLE gemSecurity (WindowID NVARCHAR(50), WindowText NVARCHAR(100), ParentWindowID NVARCHAR(50), SecurityLevel INT, WindowDescription NVARCHAR(200))",
-                "CREATE TABLE CompanyFeatures (Name NVARCHAR(100), MailingAddress NVARCHAR(400), MaintainCostCentres BIT)",
-                "INSERT INTO CompanyFeatures (Name, MailingAddress, MaintainCostCentres) VALUES ('Drad Co', 'Pune', 0)")
+        Execute(Name, Text.RegularExpressions.Regex.Split(File.ReadAllText(mSchemaScript), "^\s*GO\s*$", Text.RegularExpressions.RegexOptions.Multiline).Where(Function(b) b.Trim().Length > 0).ToArray())
+        Execute(Name, "INSERT INTO CompanyFeatures (Name, MailingAddress, MaintainCostCentres) VALUES ('Drad Co', 'Pune', 0)")
         mCompanies = New CompanyCollection
         Dim result As eOpenCompanyResult = mCompanies.OpenCompany(Name, True)
         If result <> eOpenCompanyResult.eOCR_OPENED Then Throw New InvalidOperationException("Company not opened: " & result.ToString())

@@ -646,3 +646,89 @@ CREATE TABLE StockValuationInvalidation (
     InvalidationFlag int NOT NULL DEFAULT 0
 )
 GO
+
+-- ===================================================================================
+-- Vouchers (007 Voucher.Save/GetVoucher/Delete, DRADERELQueries; 007 SerialNoValidations
+-- and DRADERELQueries.VoucherTypeAbbr join VoucherTypes). One row per voucher; EntityType is
+-- the voucher's class (Journal, Payment, ...), the other columns its header values.
+-- ===================================================================================
+CREATE TABLE Vouchers (
+    VouchersID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    EntityType nvarchar(50) NULL,
+    VoucherTypesID int NULL,
+    VoucherClassID int NULL,
+    VoucherNumber nvarchar(50) NULL,
+    VoucherDate datetime NULL,
+    Reference nvarchar(255) NULL,
+    Narration nvarchar(4000) NULL,
+    PartyLedgerID int NULL,
+    PartyName nvarchar(255) NULL,
+    Amount decimal(18,4) NULL,
+    ForexAmount decimal(18,4) NULL,
+    IsCancelled bit NOT NULL DEFAULT 0,
+    IsOptional bit NOT NULL DEFAULT 0,
+    IsPostDated bit NOT NULL DEFAULT 0,
+    EnteredBy nvarchar(100) NULL,
+    ChequeNumber nvarchar(50) NULL,
+    Guid nvarchar(50) NULL
+)
+GO
+
+-- Voucher types and their abbreviations (007 DRADERELQueries.VoucherTypeAbbr, SerialNoValidations).
+CREATE TABLE VoucherTypes (
+    VoucherTypesID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    VoucherTypesAbbr nvarchar(20) NULL,
+    Name nvarchar(100) NULL
+)
+GO
+
+-- A voucher's accounting lines (007 AccountingAllocations via DRADERELQueries.ACCTALLOC,
+-- Voucher.GetVoucher/Delete; SerialNoValidations reads StockItemsID and NewStockDetailID).
+-- DeemedPositive is 1 for a debit line.
+CREATE TABLE AccountingAllocations (
+    AccountingAllocationsID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    VouchersID int NOT NULL,
+    ID int NULL,
+    LedgerID int NULL,
+    Amount decimal(18,4) NULL,
+    IsNormalCalculationSet bit NOT NULL DEFAULT 0,
+    DeemedPositive bit NOT NULL DEFAULT 0,
+    StockItemsID int NULL,
+    NewStockDetailID int NULL
+)
+GO
+
+-- The other line tables the 007 collections save into (DRADERELQueries: BILLALLOC,
+-- BILLTAXALLOC, VOUCHERADDRESS, BUYERADDRESS, VOUCHERCATEGORY, CCALLOC, EXCISEALLOC,
+-- INTERESTCOLLECTION, INVENTORYALLOC, INVOICEDELNOTES, INVOICEORDERLISTS,
+-- INVOICEQUOTATIONLISTS, ORDERTERMS, SERIALNUMBER, USERDESCRIPTION). Enums are stored as numbers.
+CREATE TABLE BillAllocations (BillAllocationsID int IDENTITY(1,1) NOT NULL PRIMARY KEY, VouchersID int NULL, Name nvarchar(255) NULL, BillType int NULL, BillCreditPeriod nvarchar(50) NULL, Amount decimal(18,4) NULL, BillDate datetime NULL, ForexAmount decimal(18,4) NULL)
+GO
+CREATE TABLE TaxBillAllocations (TaxBillAllocationsID int IDENTITY(1,1) NOT NULL PRIMARY KEY, VouchersID int NULL, Name nvarchar(255) NULL, BillType int NULL, CreditPeriod datetime NULL, Amount decimal(18,4) NULL)
+GO
+CREATE TABLE VoucherAddress (VoucherAddressID int IDENTITY(1,1) NOT NULL PRIMARY KEY, VouchersID int NULL, Address nvarchar(255) NULL, [Index] int NULL)
+GO
+CREATE TABLE VoucherBuyerAddress (VoucherBuyerAddressID int IDENTITY(1,1) NOT NULL PRIMARY KEY, VouchersID int NULL, Address nvarchar(255) NULL, [Index] int NULL)
+GO
+CREATE TABLE CategoryAllocations (CategoryAllocationsID int IDENTITY(1,1) NOT NULL PRIMARY KEY, VouchersID int NULL, Category nvarchar(255) NULL, Description nvarchar(255) NULL, TrackNegative bit NULL, CurrencyID int NULL, ConversionRate decimal(18,6) NULL, IsNormalCalculationsSet bit NULL)
+GO
+CREATE TABLE CostCentreAllocation (CostCentreAllocationID int IDENTITY(1,1) NOT NULL PRIMARY KEY, CategoryID int NULL, VouchersID int NULL, ID int NULL, Amount decimal(18,4) NULL, CurrencyID int NULL, ConversionRate decimal(18,6) NULL, DeemedPositive bit NULL, IsNormalCalculationsSet bit NULL)
+GO
+CREATE TABLE ExciseAllocations (ExciseAllocationsID int IDENTITY(1,1) NOT NULL PRIMARY KEY, InventoryID int NULL, FromDate datetime NULL, ToDate datetime NULL, Description nvarchar(255) NULL, Code nvarchar(50) NULL)
+GO
+CREATE TABLE InterestCollections (InterestCollectionsID int IDENTITY(1,1) NOT NULL PRIMARY KEY, LedgerID int NULL, VouchersID int NULL, ID int NULL, BillType int NULL, Name nvarchar(255) NULL, Amount decimal(18,4) NULL)
+GO
+CREATE TABLE InventoryAllocation (InventoryAllocationID int IDENTITY(1,1) NOT NULL PRIMARY KEY, LedgerID int NULL, VouchersID int NULL, ID int NULL, ReferenceID int NULL, Amount decimal(18,4) NULL, BatchAllocationsCount int NULL, AccountingAllocationsCount int NULL, VatClassification int NULL, ReferenceAllocation int NULL, AdditionalCost decimal(18,4) NULL, MRPRate decimal(18,4) NOT NULL DEFAULT 0)
+GO
+CREATE TABLE InvoiceDelNotes (InvoiceDelNotesID int IDENTITY(1,1) NOT NULL PRIMARY KEY, VouchersID int NULL, ShipDeliveryNote nvarchar(255) NULL, [Index] int NULL)
+GO
+CREATE TABLE InvoiceOrderList (InvoiceOrderListID int IDENTITY(1,1) NOT NULL PRIMARY KEY, VouchersID int NULL, ID int NULL, PurchaseOrderNo nvarchar(255) NULL, [Index] int NULL)
+GO
+CREATE TABLE InvoiceQuotationList (InvoiceQuotationListID int IDENTITY(1,1) NOT NULL PRIMARY KEY, VouchersID int NULL, ID int NULL, QuotationNo nvarchar(255) NULL, [Index] int NULL)
+GO
+CREATE TABLE VouchersOrdTerms (VouchersOrdTermsID int IDENTITY(1,1) NOT NULL PRIMARY KEY, VouchersID int NULL, OrderTerms nvarchar(1000) NULL, [Index] int NULL)
+GO
+CREATE TABLE BatchSerialNumbers (BatchSerialNumbersID int IDENTITY(1,1) NOT NULL PRIMARY KEY, ID int NULL, Name nvarchar(255) NULL, [Index] int NULL, BatchAllocationsID int NULL, InventoryAllocationsID int NULL, ParentID int NULL)
+GO
+CREATE TABLE UserDescriptions (UserDescriptionsID int IDENTITY(1,1) NOT NULL PRIMARY KEY, UserDescription nvarchar(1000) NULL)
+GO

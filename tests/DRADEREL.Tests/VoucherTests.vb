@@ -1,0 +1,99 @@
+''' <summary>
+''' A voucher saved to, loaded from and deleted in the company database (V1), and written to and
+''' read from XML (V16).
+''' </summary>
+<Collection("Database")>
+Public Class VoucherTests
+
+    Public Sub New(ByVal fixture As CompanyDatabase)
+    End Sub
+
+    Private Shared Function Line(ByVal ledgerID As Integer, ByVal amount As Decimal, ByVal debit As Boolean) As AccountingAllocation
+        Dim aa As New AccountingAllocation()
+        aa.LedgerID = ledgerID
+        aa.Amount = amount
+        aa.IsDeemedPositive = debit
+        Return aa
+    End Function
+
+    Private Shared Function NewJournal(ByVal debit As Decimal, ByVal credit As Decimal) As Journal
+        Dim j As New Journal()
+        j.VoucherNumber = "J-1"
+        j.VoucherDate = New Date(2026, 12, 15)
+        j.Narration = "Rent for December"
+        j.LIST_ACCOUNTINGALLOCATIONS.Add(Line(11, debit, True))
+        j.LIST_ACCOUNTINGALLOCATIONS.Add(Line(12, credit, False))
+        Return j
+    End Function
+
+    Private Shared Function Lines(ByVal v As GeneralVoucher) As String()
+        Return v.LIST_ACCOUNTINGALLOCATIONS.Cast(Of AccountingAllocation)().Select(Function(a) a.LedgerID & ":" & a.Amount.ToString("0.00") & ":" & a.IsDeemedPositive).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub AJournalLoadedBackByItsIDHasTheSameLinesAndTotals()
+        Dim j As Journal = NewJournal(1500D, 1500D)
+        j.Save()
+
+        Dim loaded As Voucher = Voucher.GetVoucher(j.PrimaryKeyID)
+
+        Dim journal As Journal = Assert.IsType(Of Journal)(loaded)
+        Assert.Equal(New String() {"11:1500.00:True", "12:1500.00:False"}, Lines(journal))
+        Assert.Equal(1500D, journal.LIST_ACCOUNTINGALLOCATIONS.TotalAmount(True))
+        Assert.Equal(1500D, journal.LIST_ACCOUNTINGALLOCATIONS.TotalAmount(False))
+        Assert.Equal(1500D, journal.Amount)
+        Assert.Equal("Rent for December", journal.Narration)
+        Assert.Equal(New Date(2026, 12, 15), journal.VoucherDate)
+    End Sub
+
+    <Fact>
+    Public Sub SavingAgainReplacesTheLinesSavedBefore()
+        Dim j As Journal = NewJournal(1500D, 1500D)
+        j.Save()
+        Dim loaded As Journal = CType(Voucher.GetVoucher(j.PrimaryKeyID), Journal)
+        For Each aa As AccountingAllocation In loaded.LIST_ACCOUNTINGALLOCATIONS
+            aa.Amount = 900D
+        Next
+        loaded.Save()
+
+        Assert.Equal(New String() {"11:900.00:True", "12:900.00:False"}, Lines(CType(Voucher.GetVoucher(j.PrimaryKeyID), Journal)))
+    End Sub
+
+    <Fact>
+    Public Sub DeletingAVoucherRemovesItAndItsLines()
+        Dim j As Journal = NewJournal(1500D, 1500D)
+        j.Save()
+
+        j.Delete()
+
+        Assert.Null(Voucher.GetVoucher(j.PrimaryKeyID))
+        Dim key As New Dictionary(Of String, Object) From {{"@id", j.PrimaryKeyID}}
+        Assert.Equal(0, CInt(TPLUSPLUS.DB.ExecuteScalar("SELECT COUNT(*) FROM AccountingAllocations WHERE VouchersID = @id", key)))
+    End Sub
+
+    <Fact>
+    Public Sub AVoucherReadFromItsXMLHasTheSameHeaderAndLines()
+        Dim j As Journal = NewJournal(1500D, 1500D)
+        j.LIST_ACCOUNTINGALLOCATIONS(0).LedgerName = "Rent & Rates"
+
+        Dim copy As New Journal()
+        Assert.True(copy.LoadXML(j.GetXML()))
+
+        Assert.Equal(Lines(j), Lines(copy))
+        Assert.Equal("Rent & Rates", copy.LIST_ACCOUNTINGALLOCATIONS(0).LedgerName)
+        Assert.Equal("J-1", copy.VoucherNumber)
+        Assert.Equal("Rent for December", copy.Narration)
+        Assert.Equal(New Date(2026, 12, 15), copy.VoucherDate)
+    End Sub
+
+    <Fact>
+    Public Sub AnUnbalancedVoucherIsRefusedAndNotSaved()
+        Dim j As Journal = NewJournal(1500D, 1000D)
+
+        Assert.False(j.IsValid())
+        Assert.Equal("VoucherTotalsDoNotMatch", j.GetFirstError())
+        Assert.Throws(Of ApplicationException)(Sub() j.Save())
+        Assert.Equal(0, j.PrimaryKeyID)
+    End Sub
+
+End Class
