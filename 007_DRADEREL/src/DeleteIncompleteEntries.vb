@@ -64,7 +64,7 @@ Public Class DeleteIncompleteEntries
 
             If Not dtDistinct Is Nothing Then
 
-                For Each Row As DataRow In dtDistinct.Rows
+                For Each Row As DataRow In dtDistinct.Select()
 
                     If Not Row.Item(0) = 0 Then
                         Dim blnFlag As Boolean = CheckBeforDelete(Row.Item(0))

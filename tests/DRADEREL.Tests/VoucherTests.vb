@@ -20,7 +20,7 @@ Public Class VoucherTests
         Dim j As New Journal()
         j.VoucherNumber = "J-1"
         j.VoucherDate = New Date(2026, 12, 15)
-        j.Narration = "Rent for December"
+        j.Narration = "Owner's rent for December"
         j.LIST_ACCOUNTINGALLOCATIONS.Add(Line(11, debit, True))
         j.LIST_ACCOUNTINGALLOCATIONS.Add(Line(12, credit, False))
         Return j
@@ -42,7 +42,7 @@ Public Class VoucherTests
         Assert.Equal(1500D, journal.LIST_ACCOUNTINGALLOCATIONS.TotalAmount(True))
         Assert.Equal(1500D, journal.LIST_ACCOUNTINGALLOCATIONS.TotalAmount(False))
         Assert.Equal(1500D, journal.Amount)
-        Assert.Equal("Rent for December", journal.Narration)
+        Assert.Equal("Owner's rent for December", journal.Narration)
         Assert.Equal(New Date(2026, 12, 15), journal.VoucherDate)
     End Sub
 
@@ -82,7 +82,7 @@ Public Class VoucherTests
         Assert.Equal(Lines(j), Lines(copy))
         Assert.Equal("Rent & Rates", copy.LIST_ACCOUNTINGALLOCATIONS(0).LedgerName)
         Assert.Equal("J-1", copy.VoucherNumber)
-        Assert.Equal("Rent for December", copy.Narration)
+        Assert.Equal("Owner's rent for December", copy.Narration)
         Assert.Equal(New Date(2026, 12, 15), copy.VoucherDate)
     End Sub
 

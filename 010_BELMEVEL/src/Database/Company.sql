@@ -732,3 +732,36 @@ CREATE TABLE BatchSerialNumbers (BatchSerialNumbersID int IDENTITY(1,1) NOT NULL
 GO
 CREATE TABLE UserDescriptions (UserDescriptionsID int IDENTITY(1,1) NOT NULL PRIMARY KEY, UserDescription nvarchar(1000) NULL)
 GO
+
+-- Item transaction lines, their allocations and financial transactions read by the maintenance
+-- look-ups (007 DeleteIncompleteEntries: lines of a voucher, Header5Value, without live
+-- allocations; SearchDuplicatePaymentEntries: duplicate 'IBPay' payments).
+CREATE TABLE tac_itemTrnLine (
+    tac_itemTrnLine_PrimaryKey int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    tac_itemTrnLine_Header5Value int NULL,
+    tac_itemTrnLine_IsDelete bit NOT NULL DEFAULT 0,
+    Posted bit NOT NULL DEFAULT 0,
+    tacifc_XXitemTrnLineAllocations_AllocatedQuantity decimal(18,4) NOT NULL DEFAULT 0,
+    tacifc_XXitemTrnLineAllocations_AllocatedMSRP decimal(18,4) NOT NULL DEFAULT 0,
+    tacifc_XXitemTrnLineAllocations_AllocatedPrice decimal(18,4) NOT NULL DEFAULT 0,
+    tacifc_XXitemTrnLineAllocations_UMQTY decimal(18,4) NOT NULL DEFAULT 0,
+    tacifc_XXitemTrnLineAllocations_IsDelete bit NOT NULL DEFAULT 0
+)
+GO
+CREATE TABLE tacifc_XXItemTrnLineAllocations (
+    tacifc_XXitemTrnLineAllocations_PrimaryKey int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    tacifc_XXitemTrnLineAllocations_Header7Value int NULL,
+    tacifc_XXitemTrnLineAllocations_IsDelete bit NOT NULL DEFAULT 0
+)
+GO
+CREATE TABLE tac_financialTrn (
+    tac_financialTrn_PrimaryKey int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    tac_financialTrn_TranNo nvarchar(50) NULL,
+    tac_financialTrn_createUserId int NULL,
+    TAC_FINANCIALTRN_AMOUNTLOCAL decimal(18,4) NULL,
+    TAC_FINANCIALTRN_TRANDATE datetime NULL,
+    tac_financialTrn_ownerType int NULL,
+    tac_financialTrn_isDelete bit NOT NULL DEFAULT 0,
+    TAC_FINANCIALTRN_OWNERCLASSID nvarchar(20) NULL
+)
+GO
