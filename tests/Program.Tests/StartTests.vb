@@ -109,3 +109,33 @@ Public Class StartTests
         End Try
     End Sub
 End Class
+
+''' <summary>The setup assistant a new company starts with.</summary>
+Public Class SetupAssistantTests
+
+    Private Shared Sub ClickButton(ByVal f As Form, ByVal name As String)
+        Dim b As Control = f.Controls.Find(name, True).First()
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(b, New Object() {EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub NextGoesFromTheFirstPageToTheCompanyDetailsAndBackReturns()
+        Dim t As Type = GetType(MDIMain).Assembly.GetType("BELMEVEL.UI.Wizard.SetupAssistant")
+        Using wizard As Form = CType(Activator.CreateInstance(t, True), Form)
+            wizard.Show()
+            Application.DoEvents()
+            Assert.Equal("CompanySelect", wizard.Tag.GetType().Name)
+
+            ClickButton(wizard, "ButtonNext")
+            Assert.Equal("frmPage2", wizard.Tag.GetType().Name)
+            Assert.Equal("Create a new company", wizard.Text)
+
+            ' The page validates before any move: a company name and a state are required.
+            wizard.Controls.Find("txtCompanyName", True).First().Text = "Acme Traders"
+            Dim state As Object = wizard.Controls.Find("cboStateCode", True).First()
+            state.EditValue = "MH"
+            ClickButton(wizard, "ButtonBack")
+            Assert.Equal("CompanySelect", wizard.Tag.GetType().Name)
+        End Using
+    End Sub
+End Class
