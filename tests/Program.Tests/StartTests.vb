@@ -133,7 +133,7 @@ Public Class SetupAssistantTests
             ' The page validates before any move: a company name and a state are required.
             wizard.Controls.Find("txtCompanyName", True).First().Text = "Acme Traders"
             Dim state As Object = wizard.Controls.Find("cboStateCode", True).First()
-            state.EditValue = "MH"
+            state.EditValue = 27
             ClickButton(wizard, "ButtonBack")
             Assert.Equal("CompanySelect", wizard.Tag.GetType().Name)
         End Using
