@@ -86,6 +86,10 @@ Public Class StartTests
             screen.Show()
             Entry(file.DropDownItems, "&Close").PerformClick()
             Assert.True(screen.IsDisposed)
+
+            Dim toolbar As Control = main.Controls.Find("MoneyToolbar", True).First()
+            Entry(menu.Items, "Show/Hide Toolbar").PerformClick()
+            Assert.False(toolbar.Visible)
         Finally
             main.Hide()
             main.Dispose()

@@ -719,6 +719,7 @@ eh:
 
 
     Private Sub bbiShowHideToolbar_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiShowHideToolbar.ItemClick
+        MoneyToolbar.Visible = Not MoneyToolbar.Visible
     End Sub
 
     Private Sub beiSearch_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
