@@ -108,7 +108,7 @@ Partial Friend Class frmPage3 : Inherits BaseSAPage : Implements IWizardPage
                 Case Ecol.StartDate
                     fiscal.StartDate = CStr(dr(0)("StartDate"))
                 Case Ecol.EndDate
-                    fiscal.EndDate = CInt(dr(0)("EndDate"))
+                    fiscal.EndDate = CStr(dr(0)("EndDate"))
                 ' Any other column, including Extra, returns True without saving. grd_ValidateCell
                 ' passes that back as Cancel.
                 Case Else
