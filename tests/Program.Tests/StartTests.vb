@@ -106,6 +106,8 @@ Public Class StartTests
             Assert.True(main.Press(Keys.Alt Or Keys.M))
 
             Assert.Contains(main.MdiChildren, Function(f) TypeOf f Is MasterForm)
+            ' The screens open in the window's MDI area, which lies in front of the side panels.
+            Assert.IsType(Of MdiClient)(main.Controls(0))
             Assert.False(main.Press(Keys.Alt Or Keys.Q))
         Finally
             main.Hide()

@@ -312,6 +312,7 @@ Partial Public Class MDIMain
             MdiClient1.Location = New Point(0, 0)
             MdiClient1.BringToFront()
             MdiClient1.Left = 190
+            Me.Controls.OfType(Of MdiClient)().First().BringToFront()
 
             CheckWarnInfo()
             CheckConnection()
