@@ -10,10 +10,16 @@ runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.cons
 export MONO_IOMAP=all
 run() { if [ -n "${DISPLAY:-}" ]; then "$@"; else xvfb-run -a -s "-screen 0 1280x1024x24" "$@"; fi; }
 status=0
-run mono "$runner" $tests -xml TestResults.xml -noshadow -parallel none || status=$?
+rm -rf TestResults && mkdir -p TestResults
+# One runner process per test assembly (a screen's timers or threads stay inside its own
+# process), each with a time limit.
+for t in $tests; do
+  name=$(basename "$t" .dll)
+  run timeout 600 mono "$runner" "$t" -xml "TestResults/$name.xml" -noshadow -parallel none || status=$?
+done
 python3 - <<'PY'
-import xml.etree.ElementTree as E
-t = E.parse('TestResults.xml').getroot().findall('assembly')
+import glob, xml.etree.ElementTree as E
+t = [a for f in glob.glob('TestResults/*.xml') for a in E.parse(f).getroot().findall('assembly')]
 p = sum(int(a.get('passed', 0)) for a in t); f = sum(int(a.get('failed', 0)) for a in t)
 s = sum(int(a.get('skipped', 0)) for a in t)
 print(f"{p} passed, {f} failed" + (f", {s} skipped" if s else ""))
