@@ -91,14 +91,57 @@ Public MustInherit Class BaseValuationMethod
     ''' Always True, so trace lines are written whenever tracing has listeners.
     ''' </summary>
     Const ShowData As Boolean = True
+    ''' <summary>
+    ''' The engine Grouping sets up over the valued vouchers, grouped by stock item.
+    ''' </summary>
+    Public GroupingEngine As BELMEVEL.Grouping.Engine
 
     Public Sub New()
     End Sub
 
 #Region "Cosumption Rate"
+    ''' <summary>
+    ''' The rate the movement is valued at: the one a valuation method set, else its own.
+    ''' </summary>
     Protected Function GetConsumptionRate(ByVal sv As StockVoucher) As Decimal
-
+        If sv.IsOverridden Then Return sv.OverrideRate
+        Return sv.Rate
     End Function
+
+    ''' <summary>
+    ''' Takes quantity out of the inward lots, the earliest first or the latest first, and returns
+    ''' the rate it costs: the amount of the lots taken over the quantity taken (0 when there is
+    ''' none in stock).
+    ''' </summary>
+    Protected Function ConsumeLots(ByVal lots As StockVoucherCollection, ByVal quantity As Decimal, ByVal latestFirst As Boolean) As Decimal
+        Dim remaining As Decimal = quantity, amount As Decimal
+        While remaining > 0 AndAlso lots.Count > 0
+            Dim index As Integer = If(latestFirst, lots.Count - 1, 0)
+            Dim taken As Decimal = Math.Min(remaining, lots(index).ActualQty)
+            amount += taken * lots(index).Rate
+            remaining -= taken
+            lots(index).ActualQty -= taken
+            If lots(index).ActualQty = 0 Then lots.RemoveAt(index)
+        End While
+        If remaining = quantity Then Return 0
+        Return amount / (quantity - remaining)
+    End Function
+
+    ''' <summary>
+    ''' Values each outward movement at the inward lots it takes, per stock item, the earliest or
+    ''' the latest first; inward movements keep their rate.
+    ''' </summary>
+    Protected Sub ValueByLots(ByVal stockVouchers As StockVoucherCollection, ByVal inwards As Dictionary(Of String, StockVoucherCollection), ByVal latestFirst As Boolean)
+        For Each sv As StockVoucher In stockVouchers
+            Dim key As String = sv.StockItemID.ToString
+            If Not inwards.ContainsKey(key) Then inwards.Add(key, New StockVoucherCollection)
+            If sv.ActualQty > 0 Then
+                inwards(key).Add(New StockVoucher With {.StockItemID = sv.StockItemID, .ActualQty = sv.ActualQty, .Rate = sv.Rate})
+            ElseIf sv.ActualQty < 0 Then
+                sv.SetOverridePrerate(ConsumeLots(inwards(key), -sv.ActualQty, latestFirst))
+            End If
+        Next
+    End Sub
 #End Region
 
     ''' <summary>
@@ -139,9 +182,16 @@ Public MustInherit Class BaseValuationMethod
         Return returnValue
     End Function
     Sub Grouping(ByRef source As Object)
-        'Here we make it a GridTable object
-        Dim table As GridTable = source
-        table.GroupDropArea = Nothing
+        'Here we make it a table of the vouchers, each valued at its consumption rate, for the grouping engine
+        Dim table As New DataTable
+        table.Columns.Add("StockItemID", GetType(Integer))
+        table.Columns.Add("ActualQty", GetType(Decimal))
+        table.Columns.Add("Amount", GetType(Decimal))
+        For Each sv As StockVoucher In CType(source, StockVoucherCollection)
+            table.Rows.Add(sv.StockItemID, sv.ActualQty, sv.ActualQty * GetConsumptionRate(sv))
+        Next
+        GroupingEngine = New BELMEVEL.Grouping.Engine
+        GroupingEngine.DataSource = New StockVoucherSource(table)
 
         'A SortDescriptor Collection is created
         Dim list As SortDescriptorList = New SortDescriptorList
@@ -149,9 +199,9 @@ Public MustInherit Class BaseValuationMethod
         list.Add(New SortColumnDescriptor("StockItemName", ListSortDirection.Ascending))
 
         'Add one group to the Table Descriptors
-        table.TableDescriptor.GroupDescriptors.Add(New GroupDescriptor("StockItemID"))
+        GroupingEngine.GroupBy.Add("StockItemID")
 
-        ShowList("GroupLevels", table.TableDescriptor.GroupDescriptors)
+        ShowList("GroupLevels", GroupingEngine.GroupBy)
 
     End Sub
     Private Sub ShowList(ByVal title As String, ByVal list As IList)
@@ -288,8 +338,19 @@ Public Class AverageValuationMethod
         Next
     End Sub
 
+    ''' <summary>
+    ''' Moving weighted average per stock item: an inward movement adds to the quantity and amount
+    ''' on hand and keeps its own rate; an outward one goes at the amount on hand over the quantity.
+    ''' </summary>
     Private Function GetAvgRate(ByVal index As Int32, ByRef filteredStockVouchers As StockVoucherCollection, ByVal stockItemID As Int32, ByVal uniqueItemName As String) As Decimal
-
+        Dim sv As StockVoucher = filteredStockVouchers(index)
+        Dim onHand As RateAmount
+        If AvgRate Is Nothing Then AvgRate = New Dictionary(Of String, RateAmount)
+        AvgRate.TryGetValue(sv.StockItemID.ToString, onHand)
+        Dim rate As Decimal = sv.Rate
+        If sv.ActualQty < 0 Then rate = If(onHand.QtyOnHand = 0, 0D, onHand.Amount / onHand.QtyOnHand)
+        AvgRate(sv.StockItemID.ToString) = onHand + New RateAmount(sv.ActualQty, sv.ActualQty * rate)
+        Return rate
     End Function
 End Class
 ''' <summary>
@@ -303,7 +364,7 @@ Public Structure RateAmount
     End Sub
 
     Public Shared Operator +(ByVal Item1 As RateAmount, ByVal Item2 As RateAmount) As RateAmount
-
+        Return New RateAmount(Item1.QtyOnHand + Item2.QtyOnHand, Item1.Amount + Item2.Amount)
     End Operator
 End Structure
 Public Class FIFOValuationMethod
@@ -312,15 +373,21 @@ Public Class FIFOValuationMethod
 
     Private Inwards As Dictionary(Of String, StockVoucherCollection)
     Public Sub AdjustQuantities(ByRef stockVouchers As StockVoucherCollection, ByVal filters As System.Collections.ArrayList) Implements IValuationMethod.AdjustQuantities
-
+        Inwards = New Dictionary(Of String, StockVoucherCollection)
+        ValueByLots(stockVouchers, Inwards, False)
     End Sub
 End Class
 Public Class LastPurchaseValuationMethod
     Inherits BaseValuationMethod
     Implements IValuationMethod
 
+    ''' <summary>
+    ''' Every movement goes at the item's last purchase rate, so the closing stock does too.
+    ''' </summary>
     Public Sub AdjustQuantities(ByRef stockVouchers As StockVoucherCollection, ByVal filters As System.Collections.ArrayList) Implements IValuationMethod.AdjustQuantities
-
+        For i As Integer = 0 To stockVouchers.Count - 1
+            LookupRateTop2Bottom(stockVouchers.Count - 1, stockVouchers(i), stockVouchers)
+        Next
     End Sub
 End Class
 Public Class LIFOValuationMethod
@@ -330,7 +397,8 @@ Public Class LIFOValuationMethod
     Private Inwards As Dictionary(Of String, StockVoucherCollection)
 
     Public Sub AdjustQuantities(ByRef stockVouchers As StockVoucherCollection, ByVal filters As System.Collections.ArrayList) Implements IValuationMethod.AdjustQuantities
-
+        Inwards = New Dictionary(Of String, StockVoucherCollection)
+        ValueByLots(stockVouchers, Inwards, True)
     End Sub
 
 

@@ -36,10 +36,13 @@ Public Class ValuationMethodFactory
 
 
     '------------------------------------------------------------------------------------------------------------------------------
+    ''' <summary>
+    ''' The stock movements matching criteria, in date order; they become the collection the
+    ''' factory values.
+    ''' </summary>
     Public Function CreateStockVoucherCollection(ByVal criteria As String, Optional ByVal bAllVouchers As Boolean = False, Optional ByVal bCache As Boolean = True) As BELMEVEL.Reports.Collection.StockVoucherCollection
-        ' As written this returns Nothing for any criteria, so callers must check the result
-        ' before use.
-        Return Nothing
+        stockVouchers = GetStockVouchers(criteria)
+        Return stockVouchers
     End Function
 
     ''' <summary>
@@ -52,8 +55,17 @@ Public Class ValuationMethodFactory
 
 
     '------------------------------------------------------------------------------------------------------------------------------
+    ''' <summary>
+    ''' Values the vouchers by method and groups them by stock item in MyEngine, with the closing
+    ''' quantity and amount summed per item.
+    ''' </summary>
     Public Sub Calculate(ByVal method As eValuationMethod, ByVal filters As ArrayList)
-
+        Dim valuation As IValuationMethod = GetValuationMethod(method)
+        valuation.AdjustQuantities(stockVouchers, filters)
+        CType(valuation, BaseValuationMethod).Grouping(stockVouchers)
+        MyEngine = CType(valuation, BaseValuationMethod).GroupingEngine
+        SetSummariesMyEngine()
+        MyEngine.Generate()
     End Sub
 
     '------------------------------------------------------------------------------------------------------------------------------
@@ -65,8 +77,12 @@ Public Class ValuationMethodFactory
 
 #Region " Temp Methods "
 
+    ''' <summary>
+    ''' Closing quantity and closing amount (in eSummary order), summed.
+    ''' </summary>
     Public Sub SetSummariesMyEngine()
-
+        MyEngine.Summaries.Add(eSummary.ClosingQuantity.ToString, "ActualQty", AddressOf BELMEVEL.Grouping.SumSummary.CreateSummaryDelegate)
+        MyEngine.Summaries.Add(eSummary.ClosingAmount.ToString, "Amount", AddressOf BELMEVEL.Grouping.SumSummary.CreateSummaryDelegate)
     End Sub
 
     '------------------------------------------------------------------------------------------------------------------------------
@@ -104,6 +120,18 @@ Public Class ValuationMethodFactory
 
     '------------------------------------------------------------------------------------------------------------------------------
     Public Function GetValuationMethod(ByVal method As eValuationMethod) As IValuationMethod
+        Select Case method
+            Case eValuationMethod.AverageCost
+                Return New AverageValuationMethod()
+            Case eValuationMethod.FIFO
+                Return New FIFOValuationMethod()
+            Case eValuationMethod.LIFO
+                Return New LIFOValuationMethod()
+            Case eValuationMethod.LastPurchaseCost
+                Return New LastPurchaseValuationMethod()
+            Case eValuationMethod.StandardCost
+                Return New StandardCostValuationMethod()
+        End Select
         Return Nothing
     End Function
 
@@ -113,14 +141,22 @@ Public Class ValuationMethodFactory
     End Function
 
     '------------------------------------------------------------------------------------------------------------------------------
+    ''' <summary>
+    ''' The closing stock of all the items Calculate grouped.
+    ''' </summary>
     Public Sub GetValuesMy(ByVal method As eValuationMethod, ByRef detail As StockDetails)
-
+        detail = New StockDetails
+        For Each item As BELMEVEL.Grouping.GroupRow In MyEngine.PrimaryGroup.GroupRowCollection
+            GetValueMy(item.SummaryRow, method, detail)
+        Next
     End Sub
     ''' <summary>
     ''' Takes a BELMEVEL.Grouping.SummaryRow where GetValue takes an array of Syncfusion summaries.
     ''' </summary>
     Public Sub GetValueMy(ByVal summaries As BELMEVEL.Grouping.SummaryRow, ByVal method As eValuationMethod, ByRef detail As StockDetails)
-
+        detail.ClosingQuantity += CDec(CType(summaries.Summaries(eSummary.ClosingQuantity).SummaryObject, BELMEVEL.Grouping.SumSummary).Sum())
+        detail.ClosingValue += CDec(CType(summaries.Summaries(eSummary.ClosingAmount).SummaryObject, BELMEVEL.Grouping.SumSummary).Sum())
+        If detail.ClosingQuantity <> 0 Then detail.ConsumptionRate = detail.ClosingValue / detail.ClosingQuantity
     End Sub
 
     ''' <summary>
