@@ -21,6 +21,8 @@ Public Class NumberingVoucher
     End Sub
 
     Public Sub New(ByVal TargetConnectionString As String, Optional ByVal IsSQL As Boolean = False)
+        ConnectionString = TargetConnectionString
+        IsSQLServer = IsSQL
     End Sub
 
     Private Property ConnectionString() As String
@@ -41,8 +43,10 @@ Public Class NumberingVoucher
 
     Private Property IsSQLServer() As Boolean
         Get
+            Return mIsSQLServer
         End Get
         Set(ByVal value As Boolean)
+            mIsSQLServer = value
         End Set
     End Property
 
@@ -90,7 +94,19 @@ Public Class NumberingVoucher
 #Region "SetPrefixPadleftSuffix for Reset Voucher Number and Her Ex_Voucher Number"
 
     'To Reset the Voucher Number when Payroll Scheduler is ON
+    ''' <summary>
+    ''' Numbers the vouchers of a voucher type (0: of every type) afresh, in date order, from the
+    ''' type's beginning number, each padded to its width of number between its prefix and suffix.
+    ''' </summary>
     Public Sub setPrefixPadleftSuffixAndVoucherNumbers(Optional ByVal iVoucherTypeID As Integer = 0)
+        For Each vt As DataRow In getDatatable("SELECT VoucherTypesID, Prefix, Suffix, WidthOfNumber, BeginningNumber FROM VoucherTypes WHERE VoucherTypesID = @p0 OR @p0 = 0", iVoucherTypeID).Rows
+            Dim number As Integer = CInt(CheckNullDecimal(vt("BeginningNumber")))
+            For Each v As DataRow In getDatatable("SELECT VouchersID FROM Vouchers WHERE VoucherTypesID = @p0 ORDER BY VoucherDate, VouchersID", vt("VoucherTypesID")).Rows
+                ExecuteNonQuery("UPDATE Vouchers SET VoucherNumber = @p0 WHERE VouchersID = @p1",
+                                CheckNullString(vt("Prefix")) & number.ToString.PadLeft(CInt(CheckNullDecimal(vt("WidthOfNumber"))), "0"c) & CheckNullString(vt("Suffix")), v("VouchersID"))
+                number += 1
+            Next
+        Next
     End Sub
    
     Private Function DataExist(ByVal VoucherTypeID As Integer) As Boolean
@@ -127,11 +143,14 @@ Public Class NumberingVoucher
 
 #Region "private Method which Opens Recordset of the given query and returns the DataTable"
 
-    Private Function getDatatable(ByVal sSQL As String) As DataTable
+    Private Function getDatatable(ByVal sSQL As String, ByVal ParamArray values() As Object) As DataTable
 
         Dim wdtDatatable As DataTable
         Try
-        
+            wdtDatatable = New DataTable
+            Using da As New SqlDataAdapter(NewCommand(sSQL, values))
+                da.Fill(wdtDatatable)
+            End Using
         Catch ex As Exception
         End Try
 
@@ -141,11 +160,26 @@ Public Class NumberingVoucher
 
 #End Region
 
-    Private Sub ExecuteNonQuery(ByVal queryString As String)
-
+    Private Sub ExecuteNonQuery(ByVal queryString As String, ByVal ParamArray values() As Object)
+        Dim cmd As SqlCommand = NewCommand(queryString, values)
+        If cmd.Connection.State <> ConnectionState.Open Then cmd.Connection.Open()
+        cmd.ExecuteNonQuery()
     End Sub
     Private Function ExecuteScalar(ByVal queryString As String) As Object
 
+    End Function
+
+    ''' <summary>
+    ''' A command on the company database (the connection string without its ADO provider);
+    ''' values fill @p0, @p1, ... in order.
+    ''' </summary>
+    Private Function NewCommand(ByVal queryString As String, ByVal values() As Object) As SqlCommand
+        If cnSQL Is Nothing Then cnSQL = New SqlConnection(RemoveProvider(ConnectionString))
+        Dim cmd As New SqlCommand(queryString, cnSQL)
+        For i As Integer = 0 To values.Length - 1
+            cmd.Parameters.AddWithValue("@p" & i, values(i))
+        Next
+        Return cmd
     End Function
 
     ''' <summary>
@@ -182,7 +216,7 @@ Public Class NumberingVoucher
 
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        
+        If cnSQL IsNot Nothing Then cnSQL.Dispose()
     End Sub
 
     ''' <summary>
