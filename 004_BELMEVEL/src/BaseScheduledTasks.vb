@@ -7,12 +7,29 @@ Imports System.Data.OleDb
 Public Class ScheduledTasks : Implements IDisposable
     Private tmr As System.Windows.Forms.Timer
     Private mEnabled As Boolean
+    Private mTasks As DSTasks
     Public Sub New()
         tmr = New System.Windows.Forms.Timer()
         ' 60000 ms is one minute, so trigger times are checked to one-minute resolution at best.
         tmr.Interval = 60000 '1 minute
+        AddHandler tmr.Tick, AddressOf OnTick
         Enabled = False
+        mTasks = New DSTasks
+        Fill(mTasks.Tasks, "SELECT * FROM Tasks")
+        Fill(mTasks.Triggers, "SELECT * FROM Triggers")
+    End Sub
 
+    ''' <summary>
+    ''' Copies the rows of a company table into the typed table, column by column name.
+    ''' </summary>
+    Private Shared Sub Fill(ByVal table As DataTable, ByVal sql As String)
+        For Each source As DataRow In cDBMisc.GetDataTableSQL(sql).Rows
+            Dim row As DataRow = table.NewRow()
+            For Each column As DataColumn In source.Table.Columns
+                If table.Columns.Contains(column.ColumnName) Then row(column.ColumnName) = source(column)
+            Next
+            table.Rows.Add(row)
+        Next
     End Sub
     Private Sub Connect(ByVal connection As OleDbConnection)
     End Sub
@@ -27,19 +44,19 @@ Public Class ScheduledTasks : Implements IDisposable
 
 
     Public Function IsOfType(ByVal TaskName As String, ByVal ttType As TaskType) As Boolean
-
+        Return mTasks.Tasks.FindByTaskName(TaskName).Type = ttType
     End Function
     Public Function NewTask(ByVal TaskName As String) As Task
 
     End Function
 
     Public Function OpenTask(ByVal Name As String) As Task
-
+        Return New Task(mTasks.Tasks.FindByTaskName(Name))
     End Function
 
     ' Returns the list of task names
     Public Function GetTaskNames() As String()
-
+        Return (From row As DSTasks.TasksRow In mTasks.Tasks Select row.TaskName).ToArray()
     End Function
 
     Public Function Save(ByVal WorkItem As DSTasks.TasksRow) As Boolean
@@ -47,6 +64,7 @@ Public Class ScheduledTasks : Implements IDisposable
     End Function
 
     Public Sub Dispose() Implements System.IDisposable.Dispose
+        tmr.Dispose()
     End Sub
 
     Public Property Enabled() As Boolean
@@ -54,8 +72,8 @@ Public Class ScheduledTasks : Implements IDisposable
             Return mEnabled
         End Get
         Set(ByVal value As Boolean)
-
-
+            mEnabled = value
+            tmr.Enabled = value
         End Set
     End Property
 
@@ -63,11 +81,21 @@ Public Class ScheduledTasks : Implements IDisposable
     ''' Returns the number of defined tasks
     ''' </summary>
     Public Function Count() As Integer
-
+        Return mTasks.Tasks.Count
     End Function
 
     Private Sub OnTick(ByVal sender As Object, ByVal e As System.EventArgs)
+        CheckRunningTasks()
+    End Sub
 
+    ''' <summary>
+    ''' Runs every task whose trigger time has come (what the main window's timer checks each
+    ''' minute).
+    ''' </summary>
+    Public Sub CheckRunningTasks()
+        For Each name As String In GetTaskNames()
+            OpenTask(name).CheckTrigger()
+        Next
     End Sub
 End Class
 
@@ -81,12 +109,22 @@ Public Class Task
     Private mRow As DSTasks.TasksRow
 
     Friend Sub New(ByRef row As DSTasks.TasksRow)
-
+        mRow = row
     End Sub
 
 
-    Private Sub CheckTrigger()
-
+    ''' <summary>
+    ''' Fires each enabled timed trigger whose start time has passed and that has not been shown
+    ''' since, and records when it was shown.
+    ''' </summary>
+    Friend Sub CheckTrigger()
+        For Each dr As DSTasks.TriggersRow In mRow.GetChildRows("FK_Triggers_Tasks")
+            If dr.Type = TaskExec.AtTime AndAlso dr.Enabled AndAlso dr.StartTime <= Now AndAlso (dr.IsLastTimeShownNull OrElse dr.LastTimeShown < dr.StartTime) Then
+                dr.LastTimeShown = Now
+                cDBMisc.ExecSQLQuery("UPDATE Triggers SET LastTimeShown = @p0 WHERE ID = @p1", dr.LastTimeShown, dr.ID)
+                Run(dr)
+            End If
+        Next
     End Sub
 
 
@@ -97,7 +135,18 @@ Public Class Task
     End Property
     ' Reduntant
     Public Sub Run()
+        Run(CType(mRow.GetChildRows("FK_Triggers_Tasks")(0), DSTasks.TriggersRow))
+    End Sub
 
+    ''' <summary>
+    ''' A program task (TaskSpecial) backs up; any other task shows its reminder.
+    ''' </summary>
+    Private Sub Run(ByVal trigger As DSTasks.TriggersRow)
+        If mRow.Type = TaskType.TaskSpecial Then
+            Events.eBackUp(Me)
+        Else
+            Events.eShowReminder(Me, trigger)
+        End If
     End Sub
 
     ' Reduntant
