@@ -77,7 +77,7 @@ Public Class WIHelper
     Public Shared Function DetectAndRepair(ByVal productCode As String) As Boolean
     End Function
 
-    Public Shared Function GetFeatures(ByVal productCode As String) As Collections.Specialized.StringCollection
+    Public Shared Function GetFeatures(ByVal productCode As String) As System.Collections.Specialized.StringCollection
     End Function
 
     Public Shared Function ProvideComponent(ByVal productCode As String, ByVal featureName As String, ByVal compID As String) As String
@@ -155,6 +155,10 @@ Friend Class Splasher
     ''' </summary>
     ''' <remarks></remarks>
     Public Shared Sub ShowThread()
+        MySplashThread = New Threading.Thread(AddressOf Show)
+        MySplashThread.IsBackground = True
+        MySplashThread.SetApartmentState(Threading.ApartmentState.STA)
+        MySplashThread.Start()
     End Sub
 
     ''' <summary>
@@ -162,6 +166,8 @@ Friend Class Splasher
     ''' </summary>
     ''' <remarks></remarks>
     Public Shared Sub Show()
+        MySplashForm = New UI.frmSplash
+        Application.Run(MySplashForm)
     End Sub
 
     ''' <summary>
@@ -169,6 +175,15 @@ Friend Class Splasher
     ''' </summary>
     ''' <remarks></remarks>
     Public Shared Sub Close()
+        If MySplashThread Is Nothing Then Exit Sub
+        Do While MySplashForm Is Nothing OrElse Not MySplashForm.IsHandleCreated
+            If Not MySplashThread.IsAlive Then Exit Sub
+            Threading.Thread.Sleep(20)
+        Loop
+        MySplashForm.Invoke(New MethodInvoker(AddressOf MySplashForm.Close))
+        MySplashThread.Join()
+        MySplashThread = Nothing
+        MySplashForm = Nothing
     End Sub
 
     ''' <summary>
@@ -179,8 +194,12 @@ Friend Class Splasher
     ''' <remarks></remarks>
     Public Shared Property Status() As String
         Get
+            If MySplashForm Is Nothing OrElse Not MySplashForm.IsHandleCreated Then Return ""
+            Return CStr(MySplashForm.Invoke(New Func(Of String)(Function() MySplashForm.UpdateLblStatus)))
         End Get
         Set(ByVal Value As String)
+            If MySplashForm Is Nothing OrElse Not MySplashForm.IsHandleCreated Then Exit Property
+            MySplashForm.Invoke(New MethodInvoker(Sub() MySplashForm.UpdateLblStatus = Value))
         End Set
     End Property
 
@@ -254,7 +273,7 @@ Friend Class AppStartupMode
     Inherits NiniHelper
 
     Public Sub New()
-        MyBase.New(Nothing)
+        MyBase.New(ConfigFile("AppStartupMode"))
     End Sub
 
     Public Sub Startup()
@@ -269,7 +288,7 @@ Friend Class BackupSettings
     Inherits NiniHelper
 
     Public Sub New()
-        MyBase.New(Nothing)
+        MyBase.New(ConfigFile("BackupSettings"))
     End Sub
 
     Public Property LastBackupDate() As DateTime
@@ -414,6 +433,16 @@ Friend Module Globals
     End Sub
 
     Public Function GetResPath(ByVal resName As String) As String
+        Return System.IO.Path.Combine(Application.StartupPath, "Resources", resName)
+    End Function
+
+    ''' <summary>
+    ''' The settings file of that name in the program's data folder, created empty the first time.
+    ''' </summary>
+    Friend Function ConfigFile(ByVal name As String) As String
+        Dim path As String = System.IO.Path.Combine(GetApplicationDataPath(), name & ".xml")
+        If Not System.IO.File.Exists(path) Then System.IO.File.WriteAllText(path, "<Nini></Nini>")
+        Return path
     End Function
 End Module
 
