@@ -109,7 +109,7 @@ Public Class SQLExpressHelper
              & " (FILENAME = N'" & Replace(filename.Replace(".mdf", "_Log.ldf"), "'", "''") & "')" _
              & " FOR ATTACH"
 
-        Using connection As New SqlClient.SqlConnection("Data Source=(local);User ID=sa;Integrated Security=SSPI;")
+        Using connection As New SqlClient.SqlConnection(ADODB.SqlServerSetting.ToSqlClient("Data Source=(local);User ID=sa;Integrated Security=SSPI;"))
             Dim comm As New SqlCommand(sql, connection)
             Try
                 connection.Open()

@@ -755,9 +755,9 @@ namespace SqlServer
         {
             if (t.Count < 3 || !t[1].Is("DATABASE")) return;
             string db = t[2].Text;
-            var file = t.FirstOrDefault(x => x.Kind == TokKind.Str);
+            var file = t.FirstOrDefault(x => x.Kind == TokKind.Str || (x.Kind == TokKind.Var && vars.ContainsKey(x.Text)));
             if (file == null) throw new TSqlError(3201, "Cannot open backup device.");
-            string path = HostPath(file.Text);
+            string path = HostPath(file.Kind == TokKind.Var ? Convert.ToString(vars[file.Text].Value) : file.Text);
             if (t[0].Is("BACKUP"))
             {
                 if (!File.Exists(PathOf(db))) throw new TSqlError(911, "Database '" + db + "' does not exist. Make sure that the name is entered correctly.");
