@@ -6,10 +6,16 @@
 Public Class ScheduledTaskTests
     Private ReadOnly db As SqlServerFixture
     Private ReadOnly shown As New List(Of String)
+    Private Shared created As Boolean
 
     Public Sub New(ByVal fixture As SqlServerFixture)
         db = fixture
         gCompany.Database = SqlServerFixture.CompanyDatabase
+        If created Then Return
+        created = True
+        db.Execute(SqlServerFixture.CompanyDatabase,
+            "CREATE TABLE Tasks (TaskName NVARCHAR(100) PRIMARY KEY, Type INT, Comment NVARCHAR(400))",
+            "CREATE TABLE Triggers (ID INT PRIMARY KEY, TaskName NVARCHAR(100), Type INT, Enabled BIT, StartTime DATETIME, LastTimeShown DATETIME)")
     End Sub
 
     Private Sub OnReminder(ByVal sender As BELMEVEL.Task, ByVal trigger As DSTasks.TriggersRow)
@@ -19,8 +25,6 @@ Public Class ScheduledTaskTests
     <Fact>
     Public Sub OnlyATaskWhoseTimeHasComeIsRemindedAndOnlyOnce()
         db.Execute(SqlServerFixture.CompanyDatabase,
-            "CREATE TABLE Tasks (TaskName NVARCHAR(100) PRIMARY KEY, Type INT, Comment NVARCHAR(400))",
-            "CREATE TABLE Triggers (ID INT PRIMARY KEY, TaskName NVARCHAR(100), Type INT, Enabled BIT, StartTime DATETIME, LastTimeShown DATETIME)",
             "INSERT INTO Tasks VALUES ('Call supplier', 0, 'Ask for the price list')",
             "INSERT INTO Tasks VALUES ('Renew licence', 0, NULL)")
         Using cn As New SqlClient.SqlConnection(SqlClientConnectionString(SqlServerFixture.CompanyDatabase))
@@ -49,5 +53,20 @@ Public Class ScheduledTaskTests
         Finally
             RemoveHandler Events.ShowReminder, AddressOf OnReminder
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub LogonRunsTheTasksThatWaitForALogin()
+        db.Execute(SqlServerFixture.CompanyDatabase,
+            "INSERT INTO Tasks VALUES ('Check mail', 0, NULL)",
+            "INSERT INTO Triggers (ID, TaskName, Type, Enabled) VALUES (3, 'Check mail', " & CInt(TaskExec.NewLogin) & ", 1)")
+
+        AddHandler Events.ShowReminder, AddressOf OnReminder
+        Try
+            Events.NotifyLogon()
+        Finally
+            RemoveHandler Events.ShowReminder, AddressOf OnReminder
+        End Try
+        Assert.Equal({"Check mail"}, shown.ToArray())
     End Sub
 End Class
