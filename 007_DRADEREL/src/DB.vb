@@ -33,6 +33,13 @@ Namespace Global.TPLUSPLUS
             End Using
         End Function
 
+        ''' <summary>
+        ''' Runs a batch with the values it carries as parameters.
+        ''' </summary>
+        Public Function ExecuteNonQuery(ByVal batch As Global.DRADEREL.SqlBatch) As Integer
+            Return ExecuteNonQuery(batch.Text, batch.Parameters)
+        End Function
+
         Public Function ExecuteScalar(ByVal sql As String, Optional ByVal parameters As IDictionary(Of String, Object) = Nothing) As Object
             Using cn As New SqlConnection(ConnectionString), cmd As New SqlCommand(sql, cn)
                 AddParameters(cmd, parameters)
@@ -53,9 +60,10 @@ Namespace Global.TPLUSPLUS
         ''' <summary>
         ''' The whole result of a batch, one table per result set.
         ''' </summary>
-        Public Function FillDataSet(ByVal sql As String) As DataSet
+        Public Function FillDataSet(ByVal sql As String, Optional ByVal parameters As IDictionary(Of String, Object) = Nothing) As DataSet
             Dim ds As New DataSet
             Using da As New SqlDataAdapter(sql, ConnectionString)
+                AddParameters(da.SelectCommand, parameters)
                 da.Fill(ds)
             End Using
             Return ds
