@@ -5,6 +5,9 @@
 Friend Module BELMEVELLib_Tasks
     ''' <summary>Runs the scheduled tasks whose time has come.</summary>
     Friend Sub CheckRunningTasks()
+        Using tasks As New ScheduledTasks
+            tasks.CheckRunningTasks()
+        End Using
     End Sub
 
     ''' <summary>Closes the open companies' databases.</summary>
