@@ -1,0 +1,121 @@
+// Stand-in for DevExpress.XtraGrid.Views.Grid.GridView (DevExpress.XtraGrid): the table view of
+// a GridControl: options, hit tests, column chooser and filter editor over the grid's rows.
+// Grouping and master-detail rows are not shown: those calls keep their state only.
+using System;
+using System.Collections.Generic;
+using System.ComponentModel;
+using System.Data;
+using System.Drawing;
+using System.Windows.Forms;
+using DevExpress.XtraGrid.Columns;
+using DevExpress.XtraGrid.Views.Base;
+using DevExpress.XtraGrid.Views.Grid.ViewInfo;
+
+namespace DevExpress.XtraGrid.Views.Grid
+{
+    public class GridView : ColumnView
+    {
+        public GridView() { }
+        public GridView(GridControl grid) { GridControl = grid; }
+
+        public ColumnViewOptionsView OptionsView { get; } = new ColumnViewOptionsView();
+        public ColumnViewOptionsBehavior OptionsBehavior { get; } = new ColumnViewOptionsBehavior();
+        public ColumnViewOptionsCustomization OptionsCustomization { get; } = new ColumnViewOptionsCustomization();
+        public OptionsLayoutGrid OptionsLayout { get; } = new OptionsLayoutGrid();
+        public GridOptionsDetail OptionsDetail { get; } = new GridOptionsDetail();
+        public GridOptionsNavigation OptionsNavigation { get; } = new GridOptionsNavigation();
+        public GridOptionsSelection OptionsSelection { get; } = new GridOptionsSelection();
+        public GridViewAppearances Appearance { get; } = new GridViewAppearances();
+        public List<GridSummaryItem> GroupSummary { get; } = new List<GridSummaryItem>();
+        public string GroupPanelText { get; set; }
+        public ViewCaptionMode ViewCaptionMode { get; set; }
+        public ScrollVisibility HorzScrollVisibility { get; set; }
+        public ScrollVisibility VertScrollVisibility { get; set; }
+        public int ColumnPanelRowHeight { get; set; }
+        public object GroupInterval { get; set; }
+
+        public event FilterPopupListBoxEventHandler ShowFilterPopupListBox;
+        public event GridMenuEventHandler ShowGridMenu;
+        public event EventHandler EndGrouping;
+
+        public GridHitInfo CalcHitInfo(Point pt)
+        {
+            GridHitInfo hi = new GridHitInfo();
+            if (GridControl == null) return hi;
+            DataGridView.HitTestInfo h = GridControl.HitTest(pt.X, pt.Y);
+            if (h.ColumnIndex >= 0) hi.Column = ColumnOf(GridControl.Columns[h.ColumnIndex]);
+            if (h.Type == DataGridViewHitTestType.ColumnHeader) hi.HitTest = GridHitTest.Column;
+            else if (h.Type == DataGridViewHitTestType.Cell) { hi.HitTest = GridHitTest.RowCell; hi.RowHandle = h.RowIndex; }
+            else if (h.Type == DataGridViewHitTestType.RowHeader) { hi.HitTest = GridHitTest.Row; hi.RowHandle = h.RowIndex; }
+            return hi;
+        }
+
+        private GridColumn ColumnOf(DataGridViewColumn dc)
+        {
+            return Columns.ColumnByFieldName(string.IsNullOrEmpty(dc.DataPropertyName) ? dc.Name : dc.DataPropertyName);
+        }
+
+        /// <summary>Shows a column chooser: ticking a column shows it, unticking hides it.</summary>
+        public void ColumnsCustomization()
+        {
+            Form f = new Form { Text = "Customization", Width = 220, Height = 300, FormBorderStyle = FormBorderStyle.SizableToolWindow };
+            CheckedListBox list = new CheckedListBox { Dock = DockStyle.Fill, CheckOnClick = true };
+            foreach (GridColumn c in Columns) list.Items.Add(new ColumnItem(c), c.Visible);
+            list.ItemCheck += (s, e) => ((ColumnItem)list.Items[e.Index]).Column.Visible = e.NewValue == CheckState.Checked;
+            f.Controls.Add(list);
+            f.Show(GridControl == null ? null : GridControl.FindForm());
+        }
+
+        private class ColumnItem
+        {
+            public ColumnItem(GridColumn c) { Column = c; }
+            public GridColumn Column;
+            public override string ToString() { return string.IsNullOrEmpty(Column.Caption) ? Column.FieldName : Column.Caption; }
+        }
+
+        /// <summary>Asks for a filter expression (DataView.RowFilter syntax) and applies it.</summary>
+        public void ShowFilterEditor()
+        {
+            DataView dv = DataViewOf();
+            if (dv == null) return;
+            using (Form f = new Form { Text = "Filter Editor", Width = 400, Height = 110, FormBorderStyle = FormBorderStyle.FixedDialog })
+            {
+                TextBox box = new TextBox { Dock = DockStyle.Top, Text = dv.RowFilter };
+                Button ok = new Button { Text = "OK", DialogResult = DialogResult.OK, Dock = DockStyle.Bottom };
+                f.Controls.Add(box); f.Controls.Add(ok); f.AcceptButton = ok;
+                if (f.ShowDialog(GridControl.FindForm()) == DialogResult.OK) { dv.RowFilter = box.Text; ActiveFilterString = box.Text; }
+            }
+        }
+
+        /// <summary>Filters the rows on the value of a column's filter entry.</summary>
+        protected virtual void ApplyColumnFilter(GridColumn column, FilterItem listBoxItem)
+        {
+            DataView dv = DataViewOf();
+            if (dv == null) return;
+            object v = listBoxItem == null ? null : listBoxItem.Value;
+            dv.RowFilter = v == null ? "" : "[" + column.FieldName + "] = '" + Convert.ToString(v).Replace("'", "''") + "'";
+            ActiveFilterString = dv.RowFilter;
+        }
+
+        private DataView DataViewOf()
+        {
+            if (GridControl == null) return null;
+            object s = GridControl.DataSource;
+            if (s is DataView) return (DataView)s;
+            if (s is DataTable) return ((DataTable)s).DefaultView;
+            if (s is DataSet && ((DataSet)s).Tables.Count > 0) return ((DataSet)s).Tables[string.IsNullOrEmpty(GridControl.DataMember) ? ((DataSet)s).Tables[0].TableName : GridControl.DataMember].DefaultView;
+            return null;
+        }
+
+        protected virtual void OnShowFilterPopupListBox(FilterPopupListBoxEventArgs e) { ShowFilterPopupListBox?.Invoke(this, e); }
+        protected virtual void OnShowGridMenu(GridMenuEventArgs e) { ShowGridMenu?.Invoke(this, e); }
+        protected virtual void OnEndGrouping() { EndGrouping?.Invoke(this, EventArgs.Empty); }
+
+        public void ExpandAllGroups() { }
+        public void CollapseAllGroups() { }
+        public void CollapseAllDetails() { }
+        public bool GetMasterRowExpanded(int rowHandle) { return false; }
+        public void ExpandMasterRow(int rowHandle) { }
+        public BaseView GetDetailView(int rowHandle, int relationIndex) { return null; }
+    }
+}
