@@ -1,0 +1,26 @@
+// Stand-in for DevExpress.XtraPivotGrid.PivotGridFieldCollection (DevExpress.XtraPivotGrid): the
+// fields of a pivot grid; a missing field name gives Nothing.
+using System.Collections.Generic;
+
+namespace DevExpress.XtraPivotGrid
+{
+    public class PivotGridFieldCollection : List<PivotGridField>
+    {
+        private readonly PivotGridControl owner;
+
+        public PivotGridFieldCollection(PivotGridControl owner) { this.owner = owner; }
+
+        public PivotGridField this[string fieldName] { get { return Find(f => f.FieldName == fieldName); } }
+
+        public new void Add(PivotGridField field) { field.Owner = owner; base.Add(field); owner.RefreshData(); }
+
+        public PivotGridField Add(string fieldName, PivotArea area)
+        {
+            PivotGridField f = new PivotGridField(fieldName, area);
+            Add(f);
+            return f;
+        }
+
+        public void AddRange(PivotGridField[] fields) { foreach (PivotGridField f in fields) Add(f); }
+    }
+}

@@ -1,0 +1,8 @@
+// Stand-in for DevExpress.XtraReports.UI.Band (DevExpress.XtraReports): a horizontal section
+// of a report holding elements.
+namespace DevExpress.XtraReports.UI
+{
+    public class Band : XRControl
+    {
+    }
+}

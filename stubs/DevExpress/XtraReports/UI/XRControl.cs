@@ -1,0 +1,32 @@
+// Stand-in for DevExpress.XtraReports.UI.XRControl (DevExpress.XtraReports): a report element
+// with position, size, text, font, colours, borders and child elements; all stored.
+using System.Collections.Generic;
+using System.ComponentModel;
+using System.Drawing;
+using DevExpress.Utils;
+using DevExpress.XtraPrinting;
+
+namespace DevExpress.XtraReports.UI
+{
+    public class XRControl : Component
+    {
+        public string Name { get; set; }
+        public string Text { get; set; }
+        public Font Font { get; set; }
+        public Color ForeColor { get; set; }
+        public Color BackColor { get; set; }
+        public Color BorderColor { get; set; }
+        public float BorderWidth { get; set; }
+        public BorderSide Borders { get; set; }
+        public PaddingInfo Padding { get; set; }
+        public PointFloat LocationFloat { get; set; }
+        public SizeF SizeF { get; set; }
+        public float HeightF { get { return SizeF.Height; } set { SizeF = new SizeF(SizeF.Width, value); } }
+        public float WidthF { get { return SizeF.Width; } set { SizeF = new SizeF(value, SizeF.Height); } }
+        public float Dpi { get; set; } = 100f;
+        public string StyleName { get; set; }
+        public bool KeepTogether { get; set; }
+        public bool Visible { get; set; } = true;
+        public List<XRControl> Controls { get; } = new List<XRControl>();
+    }
+}
