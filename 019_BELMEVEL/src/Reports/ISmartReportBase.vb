@@ -22,6 +22,14 @@ Public Structure SummaryItem
     Public FieldName As String
     Public SummaryItemType As SummaryItemType
     Public DisplayFormat As String
+
+    ''' <summary>
+    ''' A summary of the given kind (a SummaryItemType name such as "Count") over a field.
+    ''' </summary>
+    Public Sub New(ByVal fieldName As String, ByVal summaryType As String)
+        Me.FieldName = fieldName
+        Me.SummaryItemType = CType([Enum].Parse(GetType(SummaryItemType), summaryType, True), SummaryItemType)
+    End Sub
 End Structure
 
 End Namespace
