@@ -102,4 +102,112 @@ Public MustInherit Class BaseSmartListItem
     Public Overridable Sub DrillDown(ByVal dr As DataRow) Implements Reports.Report.DrillDown
 
     End Sub
+    ''' <summary>
+    ''' Smart lists show as a grid.
+    ''' </summary>
+    Public Overridable Function getView(ByVal view As String) As Object Implements Reports.ISmartListReport.getView
+        Return SmartListViews.Grid
+    End Function
+
+    Public Overridable ReadOnly Property Title() As String Implements Reports.ISmartListReport.Title
+        Get
+            Return Name()
+        End Get
+    End Property
+
+    Public Overridable ReadOnly Property SmartListName() As String Implements Reports.ISmartListReport.SmartListName
+        Get
+            Return Name()
+        End Get
+    End Property
+
+    Public Overridable ReadOnly Property AllowCustomizing() As Boolean Implements Reports.ISmartListReport.AllowCustomizing
+        Get
+            Return True
+        End Get
+    End Property
+
+    Public Overridable ReadOnly Property AutoSave() As Boolean Implements Reports.ISmartListReport.AutoSave
+        Get
+            Return False
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Footers show when the list has summary items.
+    ''' </summary>
+    Public Overridable ReadOnly Property ShowFooters() As Boolean Implements Reports.ISmartListReport.ShowFooters
+        Get
+            Return SummaryItems IsNot Nothing AndAlso SummaryItems.Count > 0
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' One layout per visible column, in the order of VisibleColumns, with the direction of its
+    ''' entry in SortedColumns; empty when the list names no columns.
+    ''' </summary>
+    Public Overridable ReadOnly Property ColumnLayouts() As System.Collections.Generic.List(Of Reports.ColumnLayout) Implements Reports.ISmartListReport.ColumnLayouts
+        Get
+            Dim layouts As New System.Collections.Generic.List(Of Reports.ColumnLayout)
+            If VisibleColumns Is Nothing Then Return layouts
+            For i As Integer = 0 To VisibleColumns.Count - 1
+                Dim layout As New Reports.ColumnLayout With {.ColumnName = VisibleColumns(i), .VisibleIndex = i}
+                If SortedColumns IsNot Nothing Then
+                    Dim k As Integer = SortedColumns.FindIndex(Function(s) s.ColumnName = layout.ColumnName)
+                    If k >= 0 Then layout.SortOrderEnum = SortedColumns(k).SortOrder : layout.SortIndex = k
+                End If
+                layouts.Add(layout)
+            Next
+            Return layouts
+        End Get
+    End Property
+
+    Public Overridable ReadOnly Property SortColumn1() As Object Implements Reports.ISmartListReport.SortColumn1
+        Get
+            Return Nothing
+        End Get
+    End Property
+
+    Public Overridable ReadOnly Property SortColumn2() As Object Implements Reports.ISmartListReport.SortColumn2
+        Get
+            Return Nothing
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Nothing: the list window keeps its own grid view.
+    ''' </summary>
+    Public Overridable ReadOnly Property mainView() As Object Implements Reports.ISmartListReport.mainView
+        Get
+            Return Nothing
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The first table of DataSet, or Nothing without one.
+    ''' </summary>
+    Public Overridable ReadOnly Property DataTable() As DataTable Implements Reports.ISmartListReport.DataTable
+        Get
+            If DataSet Is Nothing OrElse DataSet.Tables.Count = 0 Then Return Nothing
+            Return DataSet.Tables(0)
+        End Get
+    End Property
+
+    Public Overridable ReadOnly Property View() As Object Implements Reports.ISmartListReport.View
+        Get
+            Return Nothing
+        End Get
+    End Property
+
+    Public Overridable ReadOnly Property ParamsShouldBeHidden() As Boolean Implements Reports.ISmartListReport.ParamsShouldBeHidden
+        Get
+            Return True
+        End Get
+    End Property
+
+    Public Overridable ReadOnly Property CommandText() As String Implements Reports.ISmartListReport.CommandText
+        Get
+            Return Nothing
+        End Get
+    End Property
 End Class
