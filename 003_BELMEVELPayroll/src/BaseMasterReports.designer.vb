@@ -67,7 +67,7 @@ Partial Class BaseMasterReports
         Me.PanelControl2 = New DevExpress.XtraEditors.PanelControl
         Me.PanelControl1 = New DevExpress.XtraEditors.PanelControl
         Me.LabelControl2 = New DevExpress.XtraEditors.LabelControl
-        Me.wbExtraInfo = New BELMEVEL.ObjectExtraInformation
+        Me.wbExtraInfo = New ObjectExtraInformation
         Me.lnkLblName = New System.Windows.Forms.LinkLabel
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.btnClose = New DORLEVIA.ToolbarButtonXP
@@ -593,7 +593,7 @@ Partial Class BaseMasterReports
     Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
     Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
     Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents wbExtraInfo As BELMEVEL.ObjectExtraInformation
+    Friend WithEvents wbExtraInfo As ObjectExtraInformation
     Friend WithEvents lnkLblName As System.Windows.Forms.LinkLabel
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Private WithEvents btnClose As DORLEVIA.ToolbarButtonXP

@@ -2,7 +2,7 @@ Imports Landevel.UI
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class CustomizeExpatReports
-    Inherits Landevel.UI.BaseCustomizeControl
+    Inherits BaseCustomizeControl
 
     'Control overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

@@ -41,12 +41,12 @@ Class CustomizeExpatReports
     ''' Copies the control values into DisplayOptions first, so the object handed out for saving
     ''' matches what is on screen.
     ''' </summary>
-    Public Function GetObjectToSerialize() As Object Implements Landevel.UI.IReportCustomizeDialog.GetObjectToSerialize
+    Public Function GetObjectToSerialize() As Object Implements IReportCustomizeDialog.GetObjectToSerialize
         UpdateReportParameters()
         Return Me.DisplayOptions
     End Function
 
-    Public Function GetReportWindowID() As String Implements Landevel.UI.IReportCustomizeDialog.GetReportWindowID
+    Public Function GetReportWindowID() As String Implements IReportCustomizeDialog.GetReportWindowID
         Return sWindowID
     End Function
 
@@ -54,7 +54,7 @@ Class CustomizeExpatReports
     ''' The prop argument is not read; values come from DisplayOptions. FillCombo must run first so
     ''' the stored sorting method is already in the list when it is selected.
     ''' </summary>
-    Public Sub UpdateControls(ByVal prop As Object) Implements Landevel.UI.IReportCustomizeDialog.UpdateControls
+    Public Sub UpdateControls(ByVal prop As Object) Implements IReportCustomizeDialog.UpdateControls
         FillCombo()
         chkEmpNo.Checked = Me.DisplayOptions.bEmployeeCode
         chkEmailID.Checked = Me.DisplayOptions.bShowBirthdayList
@@ -65,7 +65,7 @@ Class CustomizeExpatReports
         cmbSortingMethod.SelectedItem = Me.DisplayOptions.eSortingMethod
     End Sub
 
-    Public Sub UpdateReportParameters() Implements Landevel.UI.IReportCustomizeDialog.UpdateReportParameters
+    Public Sub UpdateReportParameters() Implements IReportCustomizeDialog.UpdateReportParameters
         DisplayOptions.bEmployeeCode = chkEmpNo.Checked
         DisplayOptions.bShowBirthdayList = chkEmailID.Checked
         DisplayOptions.bShowExpiredPassport = chkAllEmployees.Checked

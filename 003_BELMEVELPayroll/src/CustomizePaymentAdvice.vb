@@ -23,16 +23,16 @@ Friend Class CustomizePaymentAdvice
 
         Me.UpdateControls(prop)
     End Sub
-    Public Function GetObjectToSerialize() As Object Implements BELMEVEL.Infrastructure.IReportCustomizeDialog.GetObjectToSerialize
+    Public Function GetObjectToSerialize() As Object Implements IReportCustomizeDialog.GetObjectToSerialize
         Return displayOptions
     End Function
 
-    Public Function GetReportWindowID() As String Implements BELMEVEL.Infrastructure.IReportCustomizeDialog.GetReportWindowID
+    Public Function GetReportWindowID() As String Implements IReportCustomizeDialog.GetReportWindowID
         Return "PMSRV0223"
     End Function
 
 
-    Public Sub UpdateControls(ByVal prop As Object) Implements BELMEVEL.Infrastructure.IReportCustomizeDialog.UpdateControls
+    Public Sub UpdateControls(ByVal prop As Object) Implements IReportCustomizeDialog.UpdateControls
         ' Replaces the held settings object, so GetObjectToSerialize returns this one from now on.
         ' A prop of another type throws InvalidCastException, and Nothing throws inside the With
         ' block.

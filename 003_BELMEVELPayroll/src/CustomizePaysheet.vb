@@ -19,15 +19,15 @@ Friend Class CustomizePaysheet
         displayOptions = CType(prop, ParamPaysheet)
         Me.UpdateControls(prop)
     End Sub
-    Public Function GetObjectToSerialize() As Object Implements BELMEVEL.Infrastructure.IReportCustomizeDialog.GetObjectToSerialize
+    Public Function GetObjectToSerialize() As Object Implements IReportCustomizeDialog.GetObjectToSerialize
         Return displayOptions
     End Function
 
-    Public Function GetReportWindowID() As String Implements BELMEVEL.Infrastructure.IReportCustomizeDialog.GetReportWindowID
+    Public Function GetReportWindowID() As String Implements IReportCustomizeDialog.GetReportWindowID
         Return "PMSRV0019"
     End Function
 
-    Public Sub UpdateControls(ByVal prop As Object) Implements BELMEVEL.Infrastructure.IReportCustomizeDialog.UpdateControls
+    Public Sub UpdateControls(ByVal prop As Object) Implements IReportCustomizeDialog.UpdateControls
         ' A prop of another type throws InvalidCastException, and Nothing fails at the first
         ' member read in the With block.
         Me.displayOptions = CType(prop, ParamPaysheet)

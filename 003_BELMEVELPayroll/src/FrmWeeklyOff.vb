@@ -5,10 +5,10 @@ Imports Landevel.Winforms
 Imports Syncfusion.Windows.Forms.Grid
 Imports Syncfusion.Windows.Forms
 Friend Class frmWeeklyOff
-    Inherits BELMEVEL.Payroll.MasterBaseNew
-    Implements BELMEVEL.Payroll.IDataEntry
-    Implements BELMEVEL.Payroll.IWindowID
-    Implements BELMEVEL.Payroll.IMultiUserSecurity
+    Inherits MasterBaseNew
+    Implements IDataEntry
+    Implements IWindowID
+    Implements IMultiUserSecurity
 
     Dim wOff As IWeeklyOff
     Dim view As IWeeklyOffView

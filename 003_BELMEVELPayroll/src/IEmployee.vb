@@ -13,7 +13,7 @@ Imports System.Windows.Forms
 ''' members of IBaseMasterEntity.
 ''' </summary>
 Public Interface IEmployee
-    Inherits BELMEVEL.Payroll.IBaseMasterEntity
+    Inherits IBaseMasterEntity
 
 #Region " Properties "
 

@@ -7,7 +7,7 @@ Imports System.Data.OleDb
 ''' here through EmployeeClass.
 ''' </summary>
 Public Interface IEmployeeClass
-    Inherits BELMEVEL.Payroll.IBaseMasterEntity
+    Inherits IBaseMasterEntity
 
 #Region " Properties "
 

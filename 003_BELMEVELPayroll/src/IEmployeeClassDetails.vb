@@ -7,7 +7,7 @@ Imports System.Data.OleDb
 ''' to their IEmployeeClass.
 ''' </summary>
 Public Interface IEmployeeClassDetails
-    Inherits BELMEVEL.Payroll.IBaseMasterEntity
+    Inherits IBaseMasterEntity
 
 #Region " Properties "
 

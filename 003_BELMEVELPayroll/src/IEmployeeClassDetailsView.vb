@@ -10,7 +10,7 @@ Imports System.Data.OleDb
 ''' entities.
 ''' </summary>
 Public Interface IEmployeeClassDetailsView
-    Inherits BELMEVEL.Payroll.IBaseMasterView
+    Inherits IBaseMasterView
 
 
 #Region " Methods "

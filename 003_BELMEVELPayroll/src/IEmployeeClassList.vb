@@ -6,7 +6,7 @@ Imports System.Data.OleDb
 ''' Child row of an employee class detail that names one head by HeadID and HeadType.
 ''' </summary>
 Public Interface IEmployeeClassList
-    Inherits BELMEVEL.Payroll.IBaseChildEntity
+    Inherits IBaseChildEntity
 
 #Region " Properties "
 

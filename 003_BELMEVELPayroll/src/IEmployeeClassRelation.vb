@@ -7,7 +7,7 @@ Imports System.Data.OleDb
 ''' BasicSalary.
 ''' </summary>
 Public Interface IEmployeeClassRelation
-    Inherits BELMEVEL.Payroll.IBaseChildEntity
+    Inherits IBaseChildEntity
 
 #Region " Properties "
 

@@ -5,7 +5,7 @@ Imports System.Data.OleDb
 ''' Master view over employee classes. CreateEmployeeClass is its factory for new entities.
 ''' </summary>
 Public Interface IEmployeeClassView
-    Inherits BELMEVEL.Payroll.IBaseMasterView
+    Inherits IBaseMasterView
 
 #Region " Methods "
 

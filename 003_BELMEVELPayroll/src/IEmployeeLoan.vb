@@ -11,7 +11,7 @@ Imports System.Data.OleDb
 ''' their keys.
 ''' </summary>
 Public Interface IEmployeeLoan
-    Inherits BELMEVEL.Payroll.IBaseMasterEntity
+    Inherits IBaseMasterEntity
 #Region " Properties "
 
     Property Employee() As IEmployee

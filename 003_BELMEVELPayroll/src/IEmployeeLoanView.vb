@@ -9,7 +9,7 @@ Imports System.Data.OleDb
 ''' Master view over employee loans. CreateEmployeeLoan is its factory for new entities.
 ''' </summary>
 Public Interface IEmployeeLoanView
-    Inherits BELMEVEL.Payroll.IBaseMasterView
+    Inherits IBaseMasterView
 
 
 #Region " Methods "

@@ -7,7 +7,7 @@ Imports System.Windows.Forms
 ''' Master view over employees. CreateEmployee is its factory for new entities.
 ''' </summary>
 Public Interface IEmployeeView
-    Inherits BELMEVEL.Payroll.IBaseMasterView
+    Inherits IBaseMasterView
 
 #Region " Methods "
 

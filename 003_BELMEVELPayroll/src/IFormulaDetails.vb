@@ -3,7 +3,7 @@ Imports System.ComponentModel
 ''' Contract for a pay formula on PaymentHead that runs from FormulaStartDate to FormulaEndDate.
 ''' </summary>
 Public Interface IFormulaDetails
-    Inherits BELMEVEL.Payroll.IBaseMasterEntity
+    Inherits IBaseMasterEntity
 
 
 #Region " Properties "

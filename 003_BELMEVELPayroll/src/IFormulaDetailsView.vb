@@ -10,7 +10,7 @@ Imports BELMEVEL.BaseEntity
 ''' Master view over formulas. CreateFormula is its factory for new entities.
 ''' </summary>
 Public Interface IFormulaDetailsView
-    Inherits BELMEVEL.Payroll.IBaseMasterView
+    Inherits IBaseMasterView
 
 #Region " Methods "
 

@@ -5,7 +5,7 @@ Imports System.Data.OleDb
 ''' Contract for a named grade master, referenced by IEmployee and IFormulaDetails.
 ''' </summary>
 Public Interface IGrade
-    Inherits BELMEVEL.Payroll.IBaseMasterEntity
+    Inherits IBaseMasterEntity
 
 
 #Region " Properties "

@@ -7,7 +7,7 @@ Imports BELMEVEL.BaseMasterView
 ''' Master view over grades. CreateGrade is its factory for new entities.
 ''' </summary>
 Public Interface IGradeView
-    Inherits BELMEVEL.Payroll.IBaseMasterView
+    Inherits IBaseMasterView
 
 #Region " Methods "
 

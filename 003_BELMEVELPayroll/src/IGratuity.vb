@@ -3,7 +3,7 @@
 ''' GratuityDetails class.
 ''' </summary>
 Public Interface IGratuity
-    Inherits BELMEVEL.Payroll.IBaseMasterEntity
+    Inherits IBaseMasterEntity
 
 #Region " Properties "
 

@@ -2,7 +2,7 @@
 ''' Master view over gratuity settings. CreateGratuity is its factory for new entities.
 ''' </summary>
 Public Interface IGratuityView
-    Inherits BELMEVEL.Payroll.IBaseMasterView
+    Inherits IBaseMasterView
 
 #Region " Methods "
 

@@ -3,7 +3,7 @@ Imports System.Data.OleDb
 ''' Contract for a leave type, including its encashment and carry-forward limits.
 ''' </summary>
 Public Interface ILeave
-    Inherits BELMEVEL.Payroll.IBaseMasterEntity
+    Inherits IBaseMasterEntity
 
 #Region " Properties "
 

@@ -2,7 +2,7 @@
 ''' Master view over leave types. CreateLeave is its factory for new entities.
 ''' </summary>
 Public Interface ILeaveView
-    Inherits BELMEVEL.Payroll.IBaseMasterView
+    Inherits IBaseMasterView
 
 #Region " Methods "
 

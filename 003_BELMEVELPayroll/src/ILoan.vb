@@ -10,7 +10,7 @@ Imports System.Data.OleDb
 ''' Contract for a loan type named by LoanName. IEmployeeLoan refers to it through Loan.
 ''' </summary>
 Public Interface ILoan
-    Inherits BELMEVEL.Payroll.IBaseMasterEntity
+    Inherits IBaseMasterEntity
 
 #Region " Properties "
     Property LoanName() As String

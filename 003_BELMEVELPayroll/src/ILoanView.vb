@@ -4,7 +4,7 @@
 ''' Master view over loan types. CreateLoan is its factory for new entities.
 ''' </summary>
 Public Interface ILoanView
-    Inherits BELMEVEL.Payroll.IBaseMasterView
+    Inherits IBaseMasterView
 
 #Region " Methods "
 

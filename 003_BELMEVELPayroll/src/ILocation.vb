@@ -6,7 +6,7 @@ Imports System.Data.OleDb
 ''' Contract for a named location master, referenced by IEmployee and IFormulaDetails.
 ''' </summary>
 Public Interface ILocation
-    Inherits BELMEVEL.Payroll.IBaseMasterEntity
+    Inherits IBaseMasterEntity
 
 
 #Region " Properties "

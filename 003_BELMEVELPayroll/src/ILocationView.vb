@@ -5,7 +5,7 @@ Imports System.Data.OleDb
 ''' Master view over locations. CreateLocation is its factory for new entities.
 ''' </summary>
 Public Interface ILocationView
-    Inherits BELMEVEL.Payroll.IBaseMasterView
+    Inherits IBaseMasterView
 
 #Region " Methods "
 

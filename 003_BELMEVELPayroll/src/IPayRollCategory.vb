@@ -5,7 +5,7 @@ Imports System.Data.OleDb
 ''' Contract for a named payroll category. Its view factory is CreateCategory.
 ''' </summary>
 Public Interface IPayRollCategory
-    Inherits BELMEVEL.Payroll.IBaseMasterEntity
+    Inherits IBaseMasterEntity
 
 
 #Region " Properties "

@@ -5,7 +5,7 @@ Imports System.Data.OleDb
 ''' Master view over payroll categories. CreateCategory is its factory for new entities.
 ''' </summary>
 Public Interface IPayRollCategoryView
-    Inherits BELMEVEL.Payroll.IBaseMasterView
+    Inherits IBaseMasterView
 
 #Region " Methods "
 

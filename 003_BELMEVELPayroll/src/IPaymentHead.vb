@@ -7,7 +7,7 @@ Imports BELMEVEL.BaseMasterEntity
 ''' Contract for a payment head, which IFormulaDetails refers to through PaymentHead.
 ''' </summary>
 Public Interface IPaymentHead
-    Inherits BELMEVEL.Payroll.IBaseMasterEntity
+    Inherits IBaseMasterEntity
 
 
 #Region " Properties "

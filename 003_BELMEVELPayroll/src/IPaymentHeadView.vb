@@ -6,7 +6,7 @@ Imports BELMEVEL.BaseMasterView
 ''' Master view over payment heads. CreatePaymentHeads is its factory for new entities.
 ''' </summary>
 Public Interface IPaymentHeadView
-    Inherits BELMEVEL.Payroll.IBaseMasterView
+    Inherits IBaseMasterView
 
 #Region " Methods "
 

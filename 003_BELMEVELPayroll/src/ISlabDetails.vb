@@ -3,7 +3,7 @@ Imports System.ComponentModel
 ''' Child row of a formula holding StartAmount, EndAmount and Value, all as Double.
 ''' </summary>
 Public Interface ISlabDetails
-    Inherits BELMEVEL.Payroll.IBaseChildEntity
+    Inherits IBaseChildEntity
 
 #Region " Properties "
 

@@ -5,7 +5,7 @@ Imports System.Data.OleDb
 ''' Contract for a weekly-off pattern, with one flag per weekday plus detail rows.
 ''' </summary>
 Public Interface IWeeklyOff
-    Inherits BELMEVEL.Payroll.IBaseMasterEntity
+    Inherits IBaseMasterEntity
 
 
 #Region " Properties "

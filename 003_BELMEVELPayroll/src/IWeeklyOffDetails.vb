@@ -5,7 +5,7 @@ Imports System.Data.OleDb
 ''' Detail row for one DayOfWeek. StartWeek is stored alongside IsAlternateOff.
 ''' </summary>
 Public Interface IWeeklyOffDetails
-    Inherits BELMEVEL.Payroll.IBaseChildEntity
+    Inherits IBaseChildEntity
 
 #Region " Properties "
 

@@ -5,7 +5,7 @@ Imports System.Data.OleDb
 ''' Master view over weekly-off patterns. CreateWeeklyOff is its factory for new entities.
 ''' </summary>
 Public Interface IWeeklyOffView
-    Inherits BELMEVEL.Payroll.IBaseMasterView
+    Inherits IBaseMasterView
 
 #Region " Methods "
 

@@ -601,42 +601,42 @@ Friend Class frmFormulaDetails
 
 #Region " Interface "
 
-    Public Sub CancelEntry() Implements Common.IDataEntry.CancelEntry
+    Public Sub CancelEntry() Implements IDataEntry.CancelEntry
 
     End Sub
 
-    Public Sub CreateNew() Implements Common.IDataEntry.CreateNew
+    Public Sub CreateNew() Implements IDataEntry.CreateNew
 
     End Sub
 
-    Public Sub DeleteEntry() Implements Common.IDataEntry.DeleteEntry
+    Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
 
     End Sub
 
-    Public Sub PrintDirect() Implements Common.IDataEntry.PrintDirect
+    Public Sub PrintDirect() Implements IDataEntry.PrintDirect
 
     End Sub
 
-    Public Sub PrintPreview() Implements Common.IDataEntry.PrintPreview
+    Public Sub PrintPreview() Implements IDataEntry.PrintPreview
 
     End Sub
 
-    Public Function Save() As Boolean Implements Common.IDataEntry.Save
+    Public Function Save() As Boolean Implements IDataEntry.Save
 
     End Function
 
-    Public Function SaveAs() As Boolean Implements Common.IDataEntry.SaveAs
+    Public Function SaveAs() As Boolean Implements IDataEntry.SaveAs
 
 
     End Function
 
-    Public Sub SynchronizeData() Implements Common.IDataEntry.SynchronizeData
+    Public Sub SynchronizeData() Implements IDataEntry.SynchronizeData
     End Sub
 
-    Public Sub FeaturesChanged() Implements Common.IWindowID.FeaturesChanged
+    Public Sub FeaturesChanged() Implements IWindowID.FeaturesChanged
     End Sub
 
-    Public Function GetWindowID() As String Implements Common.IWindowID.GetWindowID
+    Public Function GetWindowID() As String Implements IWindowID.GetWindowID
     End Function
 
     Public Function GetMultiUserSecurityID() As MultiUserSecurity Implements IMultiUserSecurity.GetMultiUserSecurityID

@@ -4,7 +4,7 @@ Imports System.ComponentModel
 ''' Leave type master. Shows the record picked in cmbUnderView and writes the form's values back to
 ''' it. Each operation works on its own ILeave; field l is only ever reset to a blank one.
 ''' </summary>
-Friend Class frmLeave : Inherits BELMEVEL.MasterBaseNew : Implements IDataEntry, IWindowID, IMultiUserSecurity
+Friend Class frmLeave : Inherits MasterBaseNew : Implements IDataEntry, IWindowID, IMultiUserSecurity
     Private view As ILeaveView
     Private l As ILeave
 

@@ -4,7 +4,7 @@ Imports System.ComponentModel
 ''' Loan type master holding only a display name. Each operation builds its own ILoan; field loan is
 ''' only reset by EmptyFill.
 ''' </summary>
-Friend Class frmLoanMaster : Inherits BELMEVEL.MasterBaseNew : Implements IDataEntry, IWindowID, IMultiUserSecurity
+Friend Class frmLoanMaster : Inherits MasterBaseNew : Implements IDataEntry, IWindowID, IMultiUserSecurity
     Private view As ILoanView
     Private loan As ILoan
 

@@ -5,7 +5,7 @@ Imports System.ComponentModel
 ''' Location master holding only a name. Each operation builds its own ILocation; field loc is only
 ''' reset by EmptyFill.
 ''' </summary>
-Friend Class frmLocationMaster : Inherits BELMEVEL.MasterBaseNew : Implements IDataEntry, IWindowID, IMultiUserSecurity
+Friend Class frmLocationMaster : Inherits MasterBaseNew : Implements IDataEntry, IWindowID, IMultiUserSecurity
     Private loc As ILocation
     Private view As ILocationView
 

@@ -126,7 +126,7 @@ Partial Friend Class frmPayRollCategoryMaster
 
 #Region "IMultiUserSecurity"
 
-    Public Function GetMultiUserSecurityID() As Landevel.MultiUserSecurity Implements Landevel.IMultiUserSecurity.GetMultiUserSecurityID
+    Public Function GetMultiUserSecurityID() As MultiUserSecurity Implements IMultiUserSecurity.GetMultiUserSecurityID
         Return CoreObjects.Enums.Security.TypeMaster
     End Function
 #End Region

@@ -215,7 +215,7 @@ Partial Friend Class frmPaymentHead
 
 #Region "IMultiUserSecurity"
 
-    Public Function GetMultiUserSecurityID() As Landevel.MultiUserSecurity Implements Landevel.IMultiUserSecurity.GetMultiUserSecurityID
+    Public Function GetMultiUserSecurityID() As MultiUserSecurity Implements IMultiUserSecurity.GetMultiUserSecurityID
         Return CoreObjects.Enums.Security.TypeMaster
     End Function
 #End Region

@@ -284,7 +284,7 @@ Namespace UI
         ''' Builds one line per registered feature in the form "name -&gt; &lt;tab&gt; -&gt; access
         ''' result".
         ''' </summary>
-        Public Sub FeaturesChanged() Implements sb.ITrackFeatures.FeaturesChanged
+        Public Sub FeaturesChanged() Implements ITrackFeatures.FeaturesChanged
             Try
                 Dim sF As StringBuilder
 
@@ -311,7 +311,7 @@ Namespace UI
         ''' <summary>
         ''' The window ID comes from the security layer, keyed on this form instance.
         ''' </summary>
-        Public Function GetWindowID() As String Implements sb.IWindowID.GetWindowID
+        Public Function GetWindowID() As String Implements IWindowID.GetWindowID
             GetWindowID = BELMEVEL.UI.Security.GetWindowID(Me)
         End Function
 
