@@ -1,0 +1,6 @@
+''' <summary>
+''' IEmployeeClassRelationView (members as its implementers declare them).
+''' </summary>
+Public Interface IEmployeeClassRelationView
+    Inherits IBaseChildView
+End Interface
