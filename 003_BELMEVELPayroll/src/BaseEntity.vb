@@ -67,7 +67,7 @@ Public MustInherit Class BaseEntity
         End Set
     End Property
 
-    Public Overridable Property ErrorMessages() As Collections.ArrayList
+    Public Overridable Property ErrorMessages() As ArrayList
 
     Public ReadOnly Property GUID() As String
 
