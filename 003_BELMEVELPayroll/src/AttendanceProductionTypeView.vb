@@ -39,8 +39,8 @@
 
 
     ''' <summary>
-    ''' This implements IBaseMasterView.GetXML, so callers holding only that interface reach it.
+    ''' This implements IAttendanceProductionTypeView.GetXML, so callers holding only that interface reach it.
     ''' </summary>
-    Public Function GetXML() As String Implements IBaseMasterView.GetXML
+    Public Function GetXML() As String Implements IAttendanceProductionTypeView.GetXML
     End Function
 End Class

@@ -49,7 +49,7 @@ Public MustInherit Class BaseChildEntity
 
         End Set
     End Property
-    Public Overloads Property IsDelete() As Boolean
+    Public Overloads Property IsDelete() As Boolean Implements IBaseChildEntity.IsDelete
 #End Region
 
 #Region " Methods "
@@ -61,7 +61,7 @@ Public MustInherit Class BaseChildEntity
 
     End Sub
 
-    Public Overridable Function IsValid() As Boolean
+    Public Overridable Function IsValid() As Boolean Implements IBaseChildEntity.IsValid
 
     End Function
 
@@ -74,15 +74,15 @@ Public MustInherit Class BaseChildEntity
     ''' GetXML, LoadXML and GetXElement implement no interface member, so they are reachable only
     ''' through this class.
     ''' </summary>
-    Public Overridable Function GetXML() As String
+    Public Overridable Function GetXML() As String Implements IBaseChildEntity.GetXML
 
     End Function
 
-    Public Overridable Function LoadXML(ByVal doc As String) As Boolean
+    Public Overridable Function LoadXML(ByVal doc As String) As Boolean Implements IBaseChildEntity.LoadXML
 
     End Function
 
-    Public Overridable Function GetXElement() As XElement
+    Public Overridable Function GetXElement() As XElement Implements IBaseChildEntity.GetXElement
 
     End Function
 

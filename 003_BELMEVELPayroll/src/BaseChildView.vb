@@ -49,9 +49,18 @@ Public MustInherit Class BaseChildView
     ''' Friend, so code outside this assembly cannot reach the owner here. The getter returns
     ''' Nothing.
     ''' </summary>
-    Friend Overridable ReadOnly Property OwnerEntity() As IBaseEntity
+    Friend Overridable ReadOnly Property OwnerEntity() As IBaseEntity Implements IBaseChildView.OwnerEntity
         Get
             Return Nothing
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The column of the child rows that holds the owner's key; each child view names its own.
+    ''' </summary>
+    Public Overridable ReadOnly Property OwnerEntityFieldName() As String Implements IBaseChildView.OwnerEntityFieldName
+        Get
+            Return String.Empty
         End Get
     End Property
 

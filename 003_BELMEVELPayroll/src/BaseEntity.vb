@@ -58,7 +58,7 @@ Public MustInherit Class BaseEntity
     ''' <summary>
     ''' The setter is Friend, so only this assembly can mark an entity as saving.
     ''' </summary>
-    Public Property IsSaving() As Boolean
+    Public Property IsSaving() As Boolean Implements IBaseEntity.IsSaving
         Get
             Return _isSaving
         End Get
@@ -67,12 +67,12 @@ Public MustInherit Class BaseEntity
         End Set
     End Property
 
-    Public Overridable Property ErrorMessages() As ArrayList
+    Public Overridable Property ErrorMessages() As ArrayList Implements IBaseEntity.ErrorMessages
 
-    Public ReadOnly Property GUID() As String
+    Public ReadOnly Property GUID() As String Implements IBaseEntity.GUID
 
 
-    Public Overridable ReadOnly Property PrimaryKey() As Integer
+    Public Overridable ReadOnly Property PrimaryKey() As Integer Implements IBaseEntity.PrimaryKey
 
     Public ReadOnly Property IsAddMode() As Boolean
         Get
@@ -84,13 +84,42 @@ Public MustInherit Class BaseEntity
     ''' <summary>
     ''' UDF is indexed by name. The getter returns Nothing and the setter keeps nothing.
     ''' </summary>
-    Public Property UDF(ByVal name As String) As Object
+    Public Property UDF(ByVal name As String) As Object Implements IBaseEntity.UDF
         Get
             Return Nothing
         End Get
         Set(ByVal value As Object)
 
         End Set
+    End Property
+
+    Private _name As String
+
+    Public Property Name() As String Implements IBaseEntity.Name
+        Get
+            Return _name
+        End Get
+        Set(ByVal value As String)
+            _name = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' The key other companies know this entity by; entities that sync override it.
+    ''' </summary>
+    Public Overridable ReadOnly Property RemoteID() As String Implements IBaseEntity.RemoteID
+        Get
+            Return GUID
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The entity itself when it is a master entity, else Nothing.
+    ''' </summary>
+    Public ReadOnly Property MasterInterface() As IBaseMasterEntity Implements IBaseEntity.MasterInterface
+        Get
+            Return TryCast(Me, IBaseMasterEntity)
+        End Get
     End Property
 
 

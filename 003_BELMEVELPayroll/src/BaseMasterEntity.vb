@@ -110,7 +110,7 @@ Public MustInherit Class BaseMasterEntity
     ''' but can be overrided in those that need a more complex 
     ''' model to determine equality
     ''' </summary>
-    Public Overrides Function Equals(ByVal obj As Object) As Boolean
+    Public Overrides Function Equals(ByVal obj As Object) As Boolean Implements IBaseMasterEntity.Equals
 
     End Function
 
@@ -127,7 +127,7 @@ Public MustInherit Class BaseMasterEntity
 
     End Function
 
-    Public Overridable Function GetXElement() As XElement
+    Public Overridable Function GetXElement() As XElement Implements IBaseMasterEntity.GetXElement
 
     End Function
 

@@ -55,7 +55,7 @@
     ''' views has been refreshed by some else. And refresh the views if they are modified.
     ''' </summary>
     ''' -----------------------------------------------------------------------------
-    Public Overridable Property EnableLogicForRefreshIfMarkedOutOfDate() As Boolean
+    Public Overridable Property EnableLogicForRefreshIfMarkedOutOfDate() As Boolean Implements IBaseMasterView.EnableLogicForRefreshIfMarkedOutOfDate
         Get
         End Get
         Set(ByVal value As Boolean)
@@ -69,7 +69,7 @@
     ''' Returns the Object Corresponding to the Row.
     ''' </summary>
     ''' -----------------------------------------------------------------------------
-    Public Function GetByDataRow(ByVal dr As DataRow) As IBaseEntity
+    Public Function GetByDataRow(ByVal dr As DataRow) As IBaseEntity Implements IBaseMasterView.GetByDataRow
     End Function
 
     ''' -----------------------------------------------------------------------------
@@ -77,7 +77,7 @@
     ''' This method tells if the View is Current or Not.
     ''' </summary>
     ''' -----------------------------------------------------------------------------
-    Public Function IsViewMarkedOutOfDate() As Boolean
+    Public Function IsViewMarkedOutOfDate() As Boolean Implements IBaseMasterView.IsViewMarkedOutOfDate
     End Function
 
     ''' -----------------------------------------------------------------------------
@@ -101,7 +101,7 @@
     ''' This method Mark the View as Out of Date.
     ''' </summary>
     ''' -----------------------------------------------------------------------------
-    Public Sub MarkOutOfDate()
+    Public Sub MarkOutOfDate() Implements IBaseMasterView.MarkOutOfDate
     End Sub
 
     ''' -----------------------------------------------------------------------------
@@ -117,7 +117,7 @@
     ''' This method Refresh the View.
     ''' </summary>
     ''' -----------------------------------------------------------------------------
-    Public Sub Refresh()
+    Public Sub Refresh() Implements IBaseMasterView.Refresh
     End Sub
 
     ''' -----------------------------------------------------------------------------
@@ -125,14 +125,14 @@
     ''' This method Refresh the View If MarkedOutOfDate Property is set true.
     ''' </summary>
     ''' -----------------------------------------------------------------------------
-    Public Sub RefreshIfMarkedOutOfDate()
+    Public Sub RefreshIfMarkedOutOfDate() Implements IBaseMasterView.RefreshIfMarkedOutOfDate
     End Sub
     ''' -----------------------------------------------------------------------------
     ''' <summary>
     ''' GetByRemoteID
     ''' </summary>
     ''' -----------------------------------------------------------------------------
-    Public Function GetByRemoteID(ByVal remoteID As String) As IBaseEntity
+    Public Function GetByRemoteID(ByVal remoteID As String) As IBaseEntity Implements IBaseMasterView.GetByRemoteID
     End Function
 
     ''' -----------------------------------------------------------------------------
@@ -140,6 +140,6 @@
     ''' GetDataRowByRemoteID
     ''' </summary>
     ''' -----------------------------------------------------------------------------
-    Public Function GetDataRowByRemoteID(ByVal remoteID As String) As DataRow
+    Public Function GetDataRowByRemoteID(ByVal remoteID As String) As DataRow Implements IBaseMasterView.GetDataRowByRemoteID
     End Function
 End Class

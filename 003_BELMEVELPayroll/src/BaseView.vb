@@ -53,7 +53,7 @@
     End Sub
 
 
-    Protected Friend Overridable Property DataTable() As System.Data.DataTable
+    Protected Friend Overridable Property DataTable() As System.Data.DataTable Implements IBaseView.DataTable
         Get
         End Get
         Set(ByVal value As System.Data.DataTable)
@@ -61,21 +61,13 @@
     End Property
 
 
-    Public Overridable ReadOnly Property DataView() As System.Data.DataView
+    Public Overridable ReadOnly Property DataView() As System.Data.DataView Implements IBaseView.DataView
         Get
         End Get
     End Property
 
 
-    Public Property IsLoaded() As Boolean
-        Get
-        End Get
-        Set(ByVal value As Boolean)
-        End Set
-    End Property
-
-
-    Public Property IsPartialyLoaded() As Boolean
+    Public Property IsLoaded() As Boolean Implements IBaseView.IsLoaded
         Get
         End Get
         Set(ByVal value As Boolean)
@@ -83,7 +75,15 @@
     End Property
 
 
-    Public Property PrimaryKeyFieldName() As String
+    Public Property IsPartialyLoaded() As Boolean Implements IBaseView.IsPartialyLoaded
+        Get
+        End Get
+        Set(ByVal value As Boolean)
+        End Set
+    End Property
+
+
+    Public Property PrimaryKeyFieldName() As String Implements IBaseView.PrimaryKeyFieldName
         Get
         End Get
         Set(ByVal Value As String)
@@ -91,7 +91,7 @@
     End Property
 
 
-    Public Property TableName() As String
+    Public Property TableName() As String Implements IBaseView.TableName
         Get
         End Get
         Set(ByVal Value As String)
@@ -99,19 +99,19 @@
     End Property
 
 
-    Public ReadOnly Property ChildList() As ArrayList
+    Public ReadOnly Property ChildList() As ArrayList Implements IBaseView.ChildList
         Get
         End Get
     End Property
 
 
-    Friend ReadOnly Property ConnectionToken() As String
+    Friend ReadOnly Property ConnectionToken() As String Implements IBaseView.ConnectionToken
         Get
         End Get
     End Property
 
 
-    Public Overridable ReadOnly Property Count() As Integer
+    Public Overridable ReadOnly Property Count() As Integer Implements IBaseView.Count
         Get
         End Get
     End Property
@@ -125,11 +125,11 @@
     End Function
 
 
-    Public Function GetEntity(ByVal dr As DataRow) As IBaseEntity
+    Public Function GetEntity(ByVal dr As DataRow) As IBaseEntity Implements IBaseView.GetEntity
     End Function
 
 
-    Public Function GetEntity(ByVal index As Integer) As IBaseEntity
+    Public Function GetEntity(ByVal index As Integer) As IBaseEntity Implements IBaseView.GetEntity
     End Function
 
 
@@ -153,11 +153,11 @@
     End Function
 
 
-    Public Function GetDataRowByPrimaryKey(ByVal ID As Object) As DataRow
+    Public Function GetDataRowByPrimaryKey(ByVal ID As Object) As DataRow Implements IBaseView.GetDataRowByPrimaryKey
     End Function
 
 
-    Public Overridable Function Contains(ByVal id As Object) As Boolean
+    Public Overridable Function Contains(ByVal id As Object) As Boolean Implements IBaseView.Contains
     End Function
 
 
@@ -165,7 +165,7 @@
     ''' Subclasses supply this lookup. The generic GetByPrimaryKey(Of T) further down is a
     ''' separate overload, picked only when a type argument is given.
     ''' </summary>
-    Public MustOverride Function GetByPrimaryKey(ByVal primaryKey As Integer) As IBaseEntity
+    Public MustOverride Function GetByPrimaryKey(ByVal primaryKey As Integer) As IBaseEntity Implements IBaseView.GetByPrimaryKey
 
 
     Protected Friend Sub AddRow(ByVal newRow As DataRow) Implements IBaseView.AddRow
@@ -196,7 +196,7 @@
     End Sub
 
 
-    Public Sub Dispose()
+    Public Sub Dispose() Implements IDisposable.Dispose
     End Sub
 
 
@@ -220,15 +220,15 @@
     End Sub
 
 
-    Public Function GetByPrimaryKey(Of T As IBaseEntity)(ByVal primaryKey As Integer) As T
+    Public Function GetByPrimaryKey(Of T As IBaseEntity)(ByVal primaryKey As Integer) As T Implements IBaseView.GetByPrimaryKey
     End Function
 
 
-    Public Function GetEntity(Of T As IBaseEntity)(ByVal dr As DataRow) As T
+    Public Function GetEntity(Of T As IBaseEntity)(ByVal dr As DataRow) As T Implements IBaseView.GetEntity
     End Function
 
 
-    Public Function GetEntity(Of T As IBaseEntity)(ByVal index As Integer) As T
+    Public Function GetEntity(Of T As IBaseEntity)(ByVal index As Integer) As T Implements IBaseView.GetEntity
     End Function
 
 End Class

@@ -46,7 +46,7 @@ Friend Class CustomizePaymentAdvice
 
     End Sub
 
-    Public Sub UpdateReportParameters()
+    Public Sub UpdateReportParameters() Implements IReportCustomizeDialog.UpdateReportParameters
 
     End Sub
 

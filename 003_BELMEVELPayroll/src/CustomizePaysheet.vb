@@ -50,7 +50,7 @@ Friend Class CustomizePaysheet
 
         End With
     End Sub
-    Public Sub UpdateReportParameters()
+    Public Sub UpdateReportParameters() Implements IReportCustomizeDialog.UpdateReportParameters
     End Sub
     Private Sub chkIncludeGroups_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
 

@@ -3,5 +3,4 @@
 ''' </summary>
 Public Interface IAllowanceView
     Inherits IPaymentHeadView
-    Function GetXML() As String
 End Interface

@@ -4,4 +4,5 @@
 Public Interface IAttendanceProductionTypeView
     Inherits IBaseMasterView
     Function CreateAttendanceProductionType() As IAttendanceProductionType
+    Function GetXML() As String
 End Interface

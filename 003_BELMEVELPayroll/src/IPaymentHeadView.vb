@@ -11,6 +11,7 @@ Public Interface IPaymentHeadView
 #Region " Methods "
 
     Function CreatePaymentHeads() As IPaymentHead
+    Function GetXML() As String
 
 #End Region
 
