@@ -633,7 +633,7 @@ Friend Class frmFormulaDetails
     Public Sub SynchronizeData() Implements IDataEntry.SynchronizeData
     End Sub
 
-    Public Sub FeaturesChanged() Implements IWindowID.FeaturesChanged
+    Public Sub FeaturesChanged() Implements ITrackFeatures.FeaturesChanged
     End Sub
 
     Public Function GetWindowID() As String Implements IWindowID.GetWindowID

@@ -300,7 +300,7 @@ Friend Class frmMonthlyAttendanceNew
         Return Nothing
     End Function
 
-    Public Sub ShowCustomize(ByVal eTab As BELMEVEL.eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements IWindowID.ShowCustomize
+    Public Sub ShowCustomize(ByVal eTab As BELMEVEL.eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements IReportForm.ShowCustomize
 
     End Sub
 
@@ -329,7 +329,7 @@ Friend Class frmMonthlyAttendanceNew
     End Sub
 
 
-    Public Sub SetParam(Optional ByVal fileName As String = "")
+    Public Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
 
 
     End Sub

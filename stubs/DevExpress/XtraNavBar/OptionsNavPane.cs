@@ -1,0 +1,9 @@
+// Stand-in for DevExpress.XtraNavBar.OptionsNavPane (DevExpress.XtraNavBar): navigation-pane
+// looks; stored only.
+namespace DevExpress.XtraNavBar
+{
+    public class OptionsNavPane
+    {
+        public int ExpandedWidth { get; set; }
+    }
+}
