@@ -1,0 +1,7 @@
+// Stand-in for DevExpress.XtraReports.UI.Band (DevExpress.XtraReports): a horizontal section of a report.
+namespace DevExpress.XtraReports.UI
+{
+    public class Band : XRControl
+    {
+    }
+}
