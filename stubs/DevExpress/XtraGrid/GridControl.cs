@@ -40,7 +40,7 @@ namespace DevExpress.XtraGrid
         }
 
         public BaseView DefaultView { get { return mainView; } }
-        public ViewCollection ViewCollection { get; } = new ViewCollection();
+        public ViewRepositoryCollection ViewCollection { get; } = new ViewRepositoryCollection();
         public GridLevelNode LevelTree { get; private set; }
         public List<RepositoryItem> RepositoryItems { get; } = new List<RepositoryItem>();
         public bool UseEmbeddedNavigator { get; set; }

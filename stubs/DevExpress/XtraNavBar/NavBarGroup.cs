@@ -1,5 +1,5 @@
-// Stand-in for DevExpress.XtraNavBar.NavBarGroup (DevExpress.XtraNavBar): a group of a
-// navigation bar; a ControlContainer group shows its container.
+// Stand-in for DevExpress.XtraNavBar.NavBarGroup (DevExpress.XtraNavBar): a captioned group
+// of item links of a NavBarControl; a ControlContainer group shows its container instead.
 using System.ComponentModel;
 using System.Drawing;
 
@@ -7,9 +7,23 @@ namespace DevExpress.XtraNavBar
 {
     public class NavBarGroup : Component
     {
-        public NavBarGroupAppearance Appearance { get; } = new NavBarGroupAppearance();
+        private readonly NavLinkCollection itemLinks = new NavLinkCollection();
+
+        public NavBarGroup()
+        {
+            Expanded = true;
+        }
+
         public string Caption { get; set; }
         public string Name { get; set; }
+        public bool Expanded { get; set; }
+        public int GroupClientHeight { get; set; }
+        public NavLinkCollection ItemLinks
+        {
+            get { return itemLinks; }
+        }
+
+        public NavBarGroupAppearance Appearance { get; } = new NavBarGroupAppearance();
         public object Tag { get; set; }
         public StringAlignment ContentImageAlignment { get; set; }
         public NavBarGroupControlContainer ControlContainer { get; set; }
@@ -18,6 +32,5 @@ namespace DevExpress.XtraNavBar
         public NavBarGroupStyle GroupStyle { get; set; }
         public Size MinSizeImage { get; set; }
         public int SmallImageIndex { get; set; } = -1;
-        public bool Expanded { get; set; } = true;
     }
 }

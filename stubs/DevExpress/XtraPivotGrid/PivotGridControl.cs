@@ -2,12 +2,13 @@
 // DataGridView that shows its DataSource summed by the fields in the row area (one line per
 // distinct combination) across the values of the column-area fields, one column per data-area
 // field. Filter-area fields are not shown. Without row, column or data fields it shows the rows
-// as they are.
+// as they are. Its layout (column order, width and visibility) is saved to and restored from XML.
 using System;
 using System.Collections.Generic;
 using System.Data;
 using System.Linq;
 using System.Windows.Forms;
+using System.Xml.Linq;
 
 namespace DevExpress.XtraPivotGrid
 {
@@ -20,6 +21,46 @@ namespace DevExpress.XtraPivotGrid
             AllowUserToAddRows = false;
             ReadOnly = true;
             Fields = new PivotGridFieldCollection(this);
+            OptionsCustomization = new PivotGridOptionsCustomization(this);
+            OptionsPrint = new PivotGridOptionsPrint();
+        }
+
+        public PivotGridOptionsCustomization OptionsCustomization { get; private set; }
+        public PivotGridOptionsPrint OptionsPrint { get; private set; }
+
+        public void BeginUpdate()
+        {
+            SuspendLayout();
+        }
+
+        public void EndUpdate()
+        {
+            ResumeLayout();
+        }
+
+        public void SaveLayoutToXml(string xmlFile)
+        {
+            XElement root = new XElement("PivotGridLayout");
+            foreach (DataGridViewColumn c in Columns)
+                root.Add(new XElement("Field",
+                    new XAttribute("Name", c.Name),
+                    new XAttribute("Index", c.DisplayIndex),
+                    new XAttribute("Width", c.Width),
+                    new XAttribute("Visible", c.Visible)));
+            root.Save(xmlFile);
+        }
+
+        public void RestoreLayoutFromXml(string xmlFile)
+        {
+            XElement root = XElement.Load(xmlFile);
+            foreach (XElement f in root.Elements("Field"))
+            {
+                DataGridViewColumn c = Columns[(string)f.Attribute("Name")];
+                if (c == null) continue;
+                c.DisplayIndex = (int)f.Attribute("Index");
+                c.Width = (int)f.Attribute("Width");
+                c.Visible = (bool)f.Attribute("Visible");
+            }
         }
 
         public PivotGridFieldCollection Fields { get; private set; }

@@ -20,8 +20,11 @@ namespace DevExpress.XtraGrid.Views.Base
                 if (grid != null) { grid.KeyDown -= Grid_KeyDown; grid.MouseDown -= Grid_MouseDown; grid.DoubleClick -= Grid_DoubleClick; grid.Click -= Grid_Click; }
                 grid = value;
                 if (grid != null) { grid.KeyDown += Grid_KeyDown; grid.MouseDown += Grid_MouseDown; grid.DoubleClick += Grid_DoubleClick; grid.Click += Grid_Click; }
+                OnGridControlChanged();
             }
         }
+
+        protected virtual void OnGridControlChanged() { }
 
         public string Name { get; set; }
         public object Tag { get; set; }

@@ -24,7 +24,25 @@ namespace DevExpress.XtraGrid.Views.Base
         public GridColumnSortInfoCollection SortInfo { get; private set; }
         public List<StyleFormatCondition> FormatConditions { get; } = new List<StyleFormatCondition>();
         public string ActiveFilterString { get; set; }
-        public GridColumn FocusedColumn { get; set; }
+        private GridColumn focusedColumn;
+
+        /// <summary>The column of the grid's current cell (the one set while there is none).</summary>
+        public GridColumn FocusedColumn
+        {
+            get
+            {
+                if (GridControl == null || GridControl.CurrentCell == null) return focusedColumn;
+                DataGridViewColumn dc = GridControl.Columns[GridControl.CurrentCell.ColumnIndex];
+                return Columns.ColumnByFieldName(string.IsNullOrEmpty(dc.DataPropertyName) ? dc.Name : dc.DataPropertyName) ?? focusedColumn;
+            }
+            set
+            {
+                focusedColumn = value;
+                if (value == null || GridControl == null || GridControl.CurrentRow == null) return;
+                foreach (DataGridViewColumn dc in GridControl.Columns)
+                    if (dc.DataPropertyName == value.FieldName || dc.Name == value.FieldName) { GridControl.CurrentCell = GridControl.CurrentRow.Cells[dc.Index]; return; }
+            }
+        }
         public int GroupCount { get; set; }
 
         public int RowCount { get { return GridControl == null ? 0 : GridControl.Rows.Count; } }

@@ -5,6 +5,7 @@ namespace DevExpress.XtraGrid.Views.Base
     public class ColumnViewOptionsCustomization
     {
         public bool AllowColumnMoving { get; set; } = true;
+        public bool AllowColumnResizing { get; set; } = true;
         public bool AllowFilter { get; set; } = true;
         public bool AllowQuickHideColumns { get; set; } = true;
         public bool AllowSort { get; set; } = true;

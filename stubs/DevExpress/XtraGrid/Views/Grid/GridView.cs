@@ -1,6 +1,8 @@
 // Stand-in for DevExpress.XtraGrid.Views.Grid.GridView (DevExpress.XtraGrid): the table view of
 // a GridControl: options, hit tests, column chooser and filter editor over the grid's rows.
-// Grouping and master-detail rows are not shown: those calls keep their state only.
+// Grouping and master-detail rows are not shown: those calls keep their state only. It
+// forwards the grid's cell formatting, row painting, editing and validating as the view's
+// events, and applies Editable, AllowColumnResizing and AllowColumnMoving to the grid.
 using System;
 using System.Collections.Generic;
 using System.ComponentModel;
@@ -17,6 +19,7 @@ namespace DevExpress.XtraGrid.Views.Grid
     {
         public GridView() { }
         public GridView(GridControl grid) { GridControl = grid; }
+        public GridView(IContainer container) { if (container != null) container.Add(this); }
 
         public ColumnViewOptionsView OptionsView { get; } = new ColumnViewOptionsView();
         public ColumnViewOptionsBehavior OptionsBehavior { get; } = new ColumnViewOptionsBehavior();
@@ -37,6 +40,70 @@ namespace DevExpress.XtraGrid.Views.Grid
         public event FilterPopupListBoxEventHandler ShowFilterPopupListBox;
         public event GridMenuEventHandler ShowGridMenu;
         public event EventHandler EndGrouping;
+        public event CustomColumnDisplayTextEventHandler CustomColumnDisplayText;
+        public event CustomRowCellEditEventHandler CustomRowCellEdit;
+        public event RowStyleEventHandler RowStyle;
+        public event EventHandler<DevExpress.XtraEditors.Controls.BaseContainerValidateEditorEventArgs> ValidatingEditor;
+        public event KeyEventHandler KeyUp;
+
+        private GridControl hooked;
+
+        protected override void OnGridControlChanged()
+        {
+            if (GridControl == null || hooked == GridControl) return;
+            hooked = GridControl;
+            GridControl grid = GridControl;
+            grid.HandleCreated += delegate
+            {
+                grid.ReadOnly = !OptionsBehavior.Editable;
+                grid.AllowUserToResizeColumns = OptionsCustomization.AllowColumnResizing;
+                grid.AllowUserToOrderColumns = OptionsCustomization.AllowColumnMoving;
+            };
+            grid.KeyUp += delegate (object s, KeyEventArgs e) { if (grid.MainView == this && KeyUp != null) KeyUp(this, e); };
+            grid.CellFormatting += delegate (object s, DataGridViewCellFormattingEventArgs e)
+            {
+                if (grid.MainView != this || CustomColumnDisplayText == null) return;
+                CustomColumnDisplayTextEventArgs a = new CustomColumnDisplayTextEventArgs();
+                a.Value = e.Value;
+                a.DisplayText = Convert.ToString(e.Value);
+                CustomColumnDisplayText(this, a);
+                e.Value = a.DisplayText;
+                e.FormattingApplied = true;
+            };
+            grid.RowPrePaint += delegate (object s, DataGridViewRowPrePaintEventArgs e)
+            {
+                if (grid.MainView == this && RowStyle != null) RowStyle(this, new RowStyleEventArgs { RowHandle = e.RowIndex });
+            };
+            grid.CellBeginEdit += delegate (object s, DataGridViewCellCancelEventArgs e)
+            {
+                if (grid.MainView == this && CustomRowCellEdit != null) CustomRowCellEdit(this, new CustomRowCellEditEventArgs { RowHandle = e.RowIndex });
+            };
+            grid.CellValidating += delegate (object s, DataGridViewCellValidatingEventArgs e)
+            {
+                if (grid.MainView != this || ValidatingEditor == null) return;
+                DevExpress.XtraEditors.Controls.BaseContainerValidateEditorEventArgs a =
+                    new DevExpress.XtraEditors.Controls.BaseContainerValidateEditorEventArgs(e.FormattedValue);
+                ValidatingEditor(this, a);
+                e.Cancel = !a.Valid;
+            };
+        }
+
+        public void SetRowCellValue(int rowHandle, string fieldName, object value)
+        {
+            DataRow row = GetDataRow(rowHandle);
+            if (row != null)
+                row[fieldName] = value ?? DBNull.Value;
+            else if (GridControl != null && rowHandle >= 0 && rowHandle < GridControl.Rows.Count)
+                GridControl.Rows[rowHandle].Cells[fieldName].Value = value;
+        }
+
+        public void SetRowCellValue(int rowHandle, GridColumn column, object value)
+        {
+            SetRowCellValue(rowHandle, column.FieldName, value);
+        }
+
+        /// <summary>Lets the user show or hide columns, as the column chooser does.</summary>
+        public void ShowCustomization() { ColumnsCustomization(); }
 
         public GridHitInfo CalcHitInfo(Point pt)
         {
