@@ -12,7 +12,7 @@ Imports DevExpress.XtraEditors.Repository
 Imports DevExpress.XtraGrid
 Imports System.IO
 
-<DevExpress.LookAndFeel.ColorScheme(905)> Public Class frmSmartList
+<ColorScheme(905)> Public Class frmSmartList
 	Inherits DevExpress.XtraEditors.XtraForm
 #Region " Variables "
 	Private SLI As ISmartListReport

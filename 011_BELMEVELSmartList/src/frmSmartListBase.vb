@@ -6,6 +6,6 @@ Imports DevExpress.XtraGrid.Columns
 ''' <summary>
 ''' All controls and toolbar items come from the designer partial class.
 ''' </summary>
-<DevExpress.LookAndFeel.ColorScheme(DevExpress.LookAndFeel.ENUM_COLORSCHEME.Scheme_Tri)> Public Class frmSmartListBase
+<ColorScheme(ENUM_COLORSCHEME.Scheme_Tri)> Public Class frmSmartListBase
 
 End Class
