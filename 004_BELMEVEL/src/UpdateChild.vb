@@ -9,7 +9,7 @@ Imports Microsoft.SqlServer.Management.Common
 ''' </summary>
 Public Class UpdateChild
     Implements IDisposable
-    Dim childTree As Tree
+    Dim childTree As New Tree
     Dim cn As OleDbConnection
     Dim Sqlcn As SqlConnection
     Dim mIsFromMaster As Boolean
@@ -40,6 +40,24 @@ Public Class UpdateChild
         Set(ByVal Value As Boolean)
             mIsFromMaster = Value
         End Set
+    End Property
+
+    Private ReadOnly Property ServerName() As String
+        Get
+            Return Sqlcn.DataSource
+        End Get
+    End Property
+
+    Private ReadOnly Property DatabaseName() As String
+        Get
+            Return Sqlcn.Database
+        End Get
+    End Property
+
+    Private ReadOnly Property ConnectionString() As String
+        Get
+            Return Sqlcn.ConnectionString
+        End Get
     End Property
 
     Private Property IsSQLServer() As Boolean
