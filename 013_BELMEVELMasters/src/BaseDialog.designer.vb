@@ -1,3 +1,4 @@
+Namespace Global.BELMEVEL.Transaction
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class BaseDialog
     Inherits DevExpress.XtraEditors.XtraForm
@@ -17,3 +18,4 @@ Partial Class BaseDialog
     End Sub
 
 End Class
+End Namespace

@@ -1,3 +1,4 @@
+Namespace Global.BELMEVEL.Transaction
 Public Class BaseDialog
     Inherits DevExpress.XtraEditors.XtraForm
     Public QuitUnConditionally As Boolean
@@ -23,3 +24,4 @@ Public Class BaseDialog
     End Sub
 
 End Class
+End Namespace

@@ -37,7 +37,7 @@ Imports BELMEVEL.Interface.Common
     ''' <summary>
     ''' The new budget is bound to this view and has no row yet.
     ''' </summary>
-    Public Function CreateBudget() As IBudget Implements BELMEVEL.Interface.Masters.IBudgetView.CreateBudget
+    Public Function CreateBudget() As IBudget Implements BELMEVEL.IBudgetView.CreateBudget
         Return New Budget(Me)
     End Function
 
@@ -210,41 +210,41 @@ End Class
         Return resultstring
     End Function
 
-	Public Function CreateBudgetCostCentre() As IBudgetCostCentre Implements BELMEVEL.Interface.Masters.IBudgetPeriod.CreateBudgetCostCentre
+	Public Function CreateBudgetCostCentre() As IBudgetCostCentre Implements BELMEVEL.IBudgetPeriod.CreateBudgetCostCentre
 
 	End Function
 
-	Public ReadOnly Property BudgetCostCentre() As BELMEVEL.Interface.Masters.IBudgetCostCentreView Implements BELMEVEL.Interface.Masters.IBudgetPeriod.BudgetCostCentre
+	Public ReadOnly Property BudgetCostCentre() As BELMEVEL.IBudgetCostCentreView Implements BELMEVEL.IBudgetPeriod.BudgetCostCentre
 		Get
 
 		End Get
 	End Property
 
-	Public Function CreateBudgetGroup() As IBudgetGroup Implements BELMEVEL.Interface.Masters.IBudgetPeriod.CreateBudgetGroup
+	Public Function CreateBudgetGroup() As IBudgetGroup Implements BELMEVEL.IBudgetPeriod.CreateBudgetGroup
 
 	End Function
 
-	Public ReadOnly Property BudgetGroup() As BELMEVEL.Interface.Masters.IBudgetGroupView Implements BELMEVEL.Interface.Masters.IBudgetPeriod.BudgetGroup
+	Public ReadOnly Property BudgetGroup() As BELMEVEL.IBudgetGroupView Implements BELMEVEL.IBudgetPeriod.BudgetGroup
 		Get
 
 		End Get
 	End Property
 
-	Public Function CreateBudgetLedger() As IBudgetLedger Implements BELMEVEL.Interface.Masters.IBudgetPeriod.CreateBudgetLedger
+	Public Function CreateBudgetLedger() As IBudgetLedger Implements BELMEVEL.IBudgetPeriod.CreateBudgetLedger
 
 	End Function
 
-	Public ReadOnly Property BudgetLedger() As BELMEVEL.Interface.Masters.IBudgetLedgerView Implements BELMEVEL.Interface.Masters.IBudgetPeriod.BudgetLedger
+	Public ReadOnly Property BudgetLedger() As BELMEVEL.IBudgetLedgerView Implements BELMEVEL.IBudgetPeriod.BudgetLedger
 		Get
 
 		End Get
 	End Property
 
-	Public Function CreateBudgetStockItem() As IBudgetStockItem Implements BELMEVEL.Interface.Masters.IBudgetPeriod.CreateBudgetStockItem
+	Public Function CreateBudgetStockItem() As IBudgetStockItem Implements BELMEVEL.IBudgetPeriod.CreateBudgetStockItem
 
 	End Function
 
-	Public ReadOnly Property BudgetStockItem() As BELMEVEL.Interface.Masters.IBudgetStockItemView Implements BELMEVEL.Interface.Masters.IBudgetPeriod.BudgetStockItem
+	Public ReadOnly Property BudgetStockItem() As BELMEVEL.IBudgetStockItemView Implements BELMEVEL.IBudgetPeriod.BudgetStockItem
 		Get
 
 		End Get
@@ -361,7 +361,7 @@ End Class
 
 #Region "Public properties/functions/events"
 
-	Public ReadOnly Property View() As IBudgetStockItemView Implements BELMEVEL.Interface.Masters.IBudgetStockItem.View
+	Public ReadOnly Property View() As IBudgetStockItemView Implements BELMEVEL.IBudgetStockItem.View
 		Get
 			Return Me.GetView
 		End Get
@@ -369,15 +369,15 @@ End Class
 	Protected Overrides Function GetView() As Common.IBaseView
 
 	End Function
-	Public Property Amount() As Decimal Implements BELMEVEL.Interface.Masters.IBudgetStockItem.Amount
-	Public Property IsTransaction() As Boolean Implements BELMEVEL.Interface.Masters.IBudgetStockItem.IsTransaction
-	Public ReadOnly Property BudgetPeriodID() As Integer Implements BELMEVEL.Interface.Masters.IBudgetTransactionHelper.BudgetPeriodID
+	Public Property Amount() As Decimal Implements BELMEVEL.IBudgetStockItem.Amount
+	Public Property IsTransaction() As Boolean Implements BELMEVEL.IBudgetStockItem.IsTransaction
+	Public ReadOnly Property BudgetPeriodID() As Integer Implements BELMEVEL.IBudgetTransactionHelper.BudgetPeriodID
 		Get
 
 		End Get
 	End Property
-	Public Property BudgetCostCentre() As Common.ICostCentre Implements BELMEVEL.Interface.Masters.IBudgetStockItem.BudgetCostCentre
-	Public Property StockItem() As Common.IStockItem Implements BELMEVEL.Interface.Masters.IBudgetStockItem.StockItem
+	Public Property BudgetCostCentre() As Common.ICostCentre Implements BELMEVEL.IBudgetStockItem.BudgetCostCentre
+	Public Property StockItem() As Common.IStockItem Implements BELMEVEL.IBudgetStockItem.StockItem
 
 
 #End Region
@@ -495,12 +495,12 @@ End Class
         Return CType((CType(TPPIAPIManager.GetInstance, IManager).View(TABLE_COST_CENTRE_CLASSES, TABLE_COST_CENTRE_CLASSES_ALIAS)), ICostCentreClassView)
     End Function
 
-    Public ReadOnly Property RemoteID() As String Implements BELMEVEL.Interface.Remoting.IRemotable.RemoteID
+    Public ReadOnly Property RemoteID() As String Implements BELMEVEL.IRemotable.RemoteID
         Get
         End Get
     End Property
 
-    Private Property AlterID() As Integer Implements BELMEVEL.Interface.Remoting.IRemotable.AlterID
+    Private Property AlterID() As Integer Implements BELMEVEL.IRemotable.AlterID
         Get
 
             ' The alter id is fetched on every read and keyed by the class name. A rename
@@ -645,11 +645,11 @@ End Class
 
 #Region "CC Class Detail"
 
-    Public Function CreateDetailsRow() As BELMEVEL.Interface.Masters.ICostCentreClassDetail Implements BELMEVEL.Interface.Masters.ICostCentreClass.CreateDetailsRow
+    Public Function CreateDetailsRow() As BELMEVEL.ICostCentreClassDetail Implements BELMEVEL.ICostCentreClass.CreateDetailsRow
 
     End Function
 
-    Public ReadOnly Property CostcentreDetails() As BELMEVEL.Interface.Masters.ICostCentreClassDetailView Implements BELMEVEL.Interface.Masters.ICostCentreClass.CostcentreDetails
+    Public ReadOnly Property CostcentreDetails() As BELMEVEL.ICostCentreClassDetailView Implements BELMEVEL.ICostCentreClass.CostcentreDetails
         Get
 
         End Get
@@ -849,7 +849,7 @@ End Class
     ''' <summary>
     ''' The new class is bound to this view and has no row yet.
     ''' </summary>
-    Public Function CreateCostCentreClass() As BELMEVEL.Interface.Masters.ICostCentreClass Implements BELMEVEL.Interface.Masters.ICostCentreClassView.CreateCostCentreClass
+    Public Function CreateCostCentreClass() As BELMEVEL.ICostCentreClass Implements BELMEVEL.ICostCentreClassView.CreateCostCentreClass
         Return New CostCentreClass(Me)
     End Function
 
@@ -887,7 +887,7 @@ End Class
 
 #Region "GETXML method"
 
-    Public Function GetXML() As String Implements BELMEVEL.Interface.Masters.ICostCentreClassView.GetXML
+    Public Function GetXML() As String Implements BELMEVEL.ICostCentreClassView.GetXML
         Dim resultstring As String
 
         ' Fixed header text, independent of the rows in the view.

@@ -1,7 +1,7 @@
 <Serializable()> _
  Partial Public Class Budget
     Inherits BaseMasterEntity
-    Implements BELMEVEL.Masters.IBudget
+    Implements BELMEVEL.IBudget
 
     Shared sm_TableName As String = "Budget"
 

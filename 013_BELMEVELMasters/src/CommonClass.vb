@@ -1,5 +1,6 @@
 Imports System.Runtime.InteropServices
 Imports TP.DataAccess
+Namespace Global.BELMEVEL
 ''' <summary>
 ''' Module members are shared, so code inside this namespace can call them without the CommonClass
 ''' prefix.
@@ -149,3 +150,4 @@ Public Module CommonClass
 #End Region
 
 End Module
+End Namespace

@@ -532,7 +532,7 @@ End Class
 
 #Region " GetEntityFromDataRow         -   generated - handled       "
 
-    Protected Overrides Function GetEntityFromDataRow(ByVal row As DataRow) As BELMEVEL.DAL.IBaseEntity
+    Protected Overrides Function GetEntityFromDataRow(ByVal row As DataRow) As BELMEVEL.IBaseEntity
         Dim CreditLimitDetail As CreditLimitDetail
 
         ' do the exists test this way to preserve connectedness across calls

@@ -79,7 +79,7 @@ Public Module GeneralMaster
     Public Function CanCurrentUserModifyMasters(ByVal Name As Integer, ByVal PrimaryKey As Integer) As Boolean
         Return False
     End Function
-    Public Sub RemoveAllUsersHoldingRightsToModifyMasters(ByVal Name As BELMEVELMasterIAPI.MultiUserSecurity, ByVal PrimaryKey As Integer)
+    Public Sub RemoveAllUsersHoldingRightsToModifyMasters(ByVal Name As MultiUserSecurity, ByVal PrimaryKey As Integer)
         Return
     End Sub
     Public Sub SaveSelectedRecordsID(ByVal SecurityID As Integer, ByVal ID As Integer)

@@ -1,3 +1,4 @@
+Namespace Global.BELMEVEL
 Partial Class MasterBaseNew
 
     'Form overrides dispose to clean up the component list.
@@ -33,3 +34,4 @@ Partial Class MasterBaseNew
 
 #End Region
 End Class
+End Namespace

@@ -1,3 +1,4 @@
+Namespace Global.BELMEVEL
 ''' <summary>
 ''' The XP colour scheme attribute applies to this base and so to every derived master screen.
 ''' </summary>
@@ -378,3 +379,4 @@ Public Class MasterBaseNew
 
     End Sub
 End Class
+End Namespace

@@ -12,14 +12,14 @@ Imports TPPIAPI
     End Sub
 
     Public Sub New(ByVal _view As PriceLevelView, ByVal row As DataRow)
-        MyBase.New(CType(_view, Common.BaseView))
+        MyBase.New(CType(_view, BaseView))
         ' DoLoad runs after the base constructor, so the view is attached before fields are
         ' filled from the row.
         DoLoad(row)
     End Sub
 
     Public Sub New(ByVal _view As PriceLevelView)
-        MyBase.new(CType(_view, Common.BaseView))
+        MyBase.new(CType(_view, BaseView))
     End Sub
 
     Public Sub New()

@@ -55,7 +55,7 @@ Imports TPPIAPI
 	Public Function GetXML() As String Implements IPriceLevelView.GetXML
 		' Export goes through Common.PriceLevelView, a separate type from this view despite
 		' the shared name.
-		Dim view As Common.PriceLevelView = New Common.PriceLevelView
+		Dim view As PriceLevelView = New PriceLevelView
 		Return GetXML(view)
 	End Function
 End Class

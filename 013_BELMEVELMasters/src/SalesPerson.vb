@@ -13,14 +13,14 @@ Imports TPPIAPI
     End Sub
 
     Public Sub New(ByVal _view As SalesPersonView, ByVal row As DataRow)
-        mybase.new(CType(_view, Common.BaseView))
+        mybase.new(CType(_view, BaseView))
         ' Fields are filled from the row only after the base constructor has attached the
         ' view.
         DoLoad(row)
     End Sub
 
     Public Sub New(ByVal _view As SalesPersonView)
-        mybase.New(CType(_view, Common.BaseView))
+        mybase.New(CType(_view, BaseView))
     End Sub
 
     Public Sub New()

@@ -48,7 +48,7 @@ Imports TPPIAPI
 
 	Public Function GetXML() As String Implements ISalesPersonView.GetXML
 		' Export goes through Common.SalesPersonView, a different type from this view.
-		Dim view As Common.SalesPersonView = New Common.SalesPersonView
+		Dim view As SalesPersonView = New SalesPersonView
 		Return GetXML(view)
 	End Function
 End Class

@@ -89,8 +89,8 @@ Imports belmevel.Inventory
 			ParentGroupID = CType(Value, StockGroup).LocalID
 		End Set
 	End Property
-       Public Property RefreshUnder() As Boolean Implements BELMEVEL.Masters.IStockGroup.RefreshUnder
-       Public Property Childs() As String Implements BELMEVEL.Masters.IStockGroup.Childs
+       Public Property RefreshUnder() As Boolean Implements BELMEVEL.IStockGroup.RefreshUnder
+       Public Property Childs() As String Implements BELMEVEL.IStockGroup.Childs
 
 	''' <summary>
 	''' Commit runs only after InternalSave finishes. Any exception rolls back and is rethrown
@@ -217,7 +217,7 @@ Imports belmevel.Inventory
        Protected Property HasMfgDate As Boolean Implements IStockGroup.HasMfgDate
        Protected Property IsPerishableOn As Boolean Implements IStockGroup.IsPerishableOn
        Protected Property CostingMethod As eStockItemCostingMethod Implements IStockGroup.CostingMethod
-       Protected Property Denominator As Integer Implements BELMEVEL.Masters.IStockGroup.Denominator
+       Protected Property Denominator As Integer Implements BELMEVEL.IStockGroup.Denominator
 #End Region
 #Region "IDisposable Implementation"
 	Protected Overrides Sub Dispose(ByVal disposing As Boolean)

@@ -151,7 +151,7 @@ Imports belmevel.Accounting
                End If
            End Set
        End Property
-       Public Property RefreshID() As eRefreshID Implements BELMEVEL.Masters.IUnitOfMeasure.RefreshID
+       Public Property RefreshID() As eRefreshID Implements BELMEVEL.IUnitOfMeasure.RefreshID
 
        Private Function InternalSave(Optional ByVal CanValidate As Boolean = True) As Boolean
            ' This check runs before any command, so a rejected symbol writes nothing. Passing

@@ -37,7 +37,7 @@ Public Class VoucherRestartNumberingView
     ''' <summary>
     ''' Any row handed in yields Nothing.
     ''' </summary>
-    Protected Overrides Function GetEntityFromDataRow(ByVal row As System.Data.DataRow) As TPPIAPI.BusinessLogicInterface.IBaseEntity
+    Protected Overrides Function GetEntityFromDataRow(ByVal row As System.Data.DataRow) As IBaseEntity
         Return Nothing
     End Function
 

@@ -183,7 +183,7 @@ Public Class VoucherSuffix
 
 #Region "Methods Overridden"
 
-    Protected Overrides Function GetView() As TPPIAPI.BusinessLogicInterface.IBaseView
+    Protected Overrides Function GetView() As IBaseView
         Return Me.View
     End Function
 

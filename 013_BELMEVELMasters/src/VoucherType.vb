@@ -8,7 +8,7 @@ Imports log4net
 Imports BELMEVEL.Common.Security
 Imports Extension
 
-<Serializable()> Public Class VoucherTypes : Inherits BELMEVEL.BaseClasses.BaseMasterEntity : Implements BELMEVEL.Masters.IVoucherType
+<Serializable()> Public Class VoucherTypes : Inherits BaseMasterEntity : Implements BELMEVEL.IVoucherType
 
 #Region " Class Ariables "
 
@@ -43,7 +43,7 @@ Imports Extension
     Private mPOSLedger As VoucherPOSLedger
 
     Private mAsMfgJrnl As Boolean
-    Private mNumberingTypeID As BELMEVEL.Masters.eNumberingType
+    Private mNumberingTypeID As BELMEVEL.eNumberingType
     Private mBeginningNumber As Integer
     Private mWidthOfNumber As Integer
 
@@ -210,11 +210,11 @@ Imports Extension
             mMultiNarration = Value
         End Set
     End Property
-    Public Overloads Property NumberingTypeID() As BELMEVEL.Masters.eNumberingType Implements IVoucherType.NumberingTypeID
+    Public Overloads Property NumberingTypeID() As BELMEVEL.eNumberingType Implements IVoucherType.NumberingTypeID
         Get
             Return mNumberingTypeID
         End Get
-        Set(ByVal Value As BELMEVEL.Masters.eNumberingType)
+        Set(ByVal Value As BELMEVEL.eNumberingType)
             mNumberingTypeID = Value
         End Set
     End Property
@@ -576,43 +576,43 @@ Imports Extension
     ''' Each Create*Row call replaces the previously held row object. Only the most recent one
     ''' stays in the field. The new row is parented to this type but not added to any view.
     ''' </summary>
-    Public Function CreatePrefixRow() As BELMEVEL.Masters.IVoucherPrefix Implements BELMEVEL.Masters.IVoucherType.CreatePrefixRow
+    Public Function CreatePrefixRow() As BELMEVEL.IVoucherPrefix Implements BELMEVEL.IVoucherType.CreatePrefixRow
         mPrefix = New BELMEVEL.Masters.VoucherPrefix
         mPrefix.SetParent(Me)
 
 
         Return mPrefix
     End Function
-    Public ReadOnly Property Prefix() As BELMEVEL.Masters.IVoucherPrefixView Implements BELMEVEL.Masters.IVoucherType.Prefix
+    Public ReadOnly Property Prefix() As BELMEVEL.IVoucherPrefixView Implements BELMEVEL.IVoucherType.Prefix
         Get
             Return mView.Prefix
         End Get
     End Property
-    Public Function CreateSuffixRow() As BELMEVEL.Masters.IVoucherSuffix Implements BELMEVEL.Masters.IVoucherType.CreateSuffixRow
+    Public Function CreateSuffixRow() As BELMEVEL.IVoucherSuffix Implements BELMEVEL.IVoucherType.CreateSuffixRow
         mSuffix = New BELMEVEL.Masters.VoucherSuffix
         mSuffix.SetParent(Me)
         Return mSuffix
     End Function
 
-    Public ReadOnly Property Suffix() As BELMEVEL.Masters.IVoucherSuffixView Implements BELMEVEL.Masters.IVoucherType.Suffix
+    Public ReadOnly Property Suffix() As BELMEVEL.IVoucherSuffixView Implements BELMEVEL.IVoucherType.Suffix
         Get
             Return mView.Suffix
         End Get
     End Property
-    Public Function CreateRestartNoRow() As BELMEVEL.Masters.IVoucherRestartNumbering Implements BELMEVEL.Masters.IVoucherType.CreateRestartNoRow
+    Public Function CreateRestartNoRow() As BELMEVEL.IVoucherRestartNumbering Implements BELMEVEL.IVoucherType.CreateRestartNoRow
         mRestartNumbering = New VoucherRestartNumbering
         mRestartNumbering.SetParent(Me)
 
         Return mRestartNumbering
     End Function
 
-    Public ReadOnly Property RestartNumbering() As BELMEVEL.Masters.IVoucherRestartNumberingView Implements BELMEVEL.Masters.IVoucherType.RestartNumbering
+    Public ReadOnly Property RestartNumbering() As BELMEVEL.IVoucherRestartNumberingView Implements BELMEVEL.IVoucherType.RestartNumbering
         Get
             Return mView.RestartNumbering
         End Get
     End Property
-    Public Function CreateClassRow() As BELMEVEL.Masters.IVoucherClass Implements BELMEVEL.Masters.IVoucherType.CreateClassRow
-        mVoucherClass = New BELMEVEL.Masters.VoucherClass
+    Public Function CreateClassRow() As BELMEVEL.IVoucherClass Implements BELMEVEL.IVoucherType.CreateClassRow
+        mVoucherClass = New BELMEVEL.VoucherClass
         mVoucherClass.SetParent(Me)
         ' Unlike prefix, suffix, restart and POS rows, a class row goes into the child view
         ' immediately. It is then counted by HasVoucherClass and listed by ExistingClassIDs
@@ -621,19 +621,19 @@ Imports Extension
         Return mVoucherClass
     End Function
 
-    Public ReadOnly Property VoucherClass() As BELMEVEL.Masters.IVoucherClassView Implements BELMEVEL.Masters.IVoucherType.VoucherClass
+    Public ReadOnly Property VoucherClass() As BELMEVEL.IVoucherClassView Implements BELMEVEL.IVoucherType.VoucherClass
         Get
             Return mView.VoucherClass
         End Get
     End Property
 
-    Public Function CreatePOSLedger() As BELMEVEL.Masters.IVoucherPOSLedger Implements IVoucherType.CreatePOSLedger
+    Public Function CreatePOSLedger() As BELMEVEL.IVoucherPOSLedger Implements IVoucherType.CreatePOSLedger
         mPOSLedger = New BELMEVEL.Masters.VoucherPOSLedger
         mPOSLedger.SetParent(Me)
         Return mPOSLedger
     End Function
 
-    Public ReadOnly Property POSLedger() As BELMEVEL.Masters.IVoucherPOSLedgerView Implements IVoucherType.POSLedger
+    Public ReadOnly Property POSLedger() As BELMEVEL.IVoucherPOSLedgerView Implements IVoucherType.POSLedger
         Get
             Return Me.View.POSLedger
         End Get
@@ -683,7 +683,7 @@ End Class
 ''' Entities come from the "VoucherType" table keyed on "VoucherType_Id". Each row becomes a
 ''' VoucherTypes bound to this view.
 ''' </summary>
-<Serializable()> Public Class VoucherTypeView : Inherits BELMEVEL.BaseClasses.BaseMasterView : Implements BELMEVEL.Masters.IVoucherTypeView
+<Serializable()> Public Class VoucherTypeView : Inherits BaseMasterView : Implements BELMEVEL.IVoucherTypeView
 
     Public Sub New(ByVal bLoadAllData As Boolean)
         MyBase.New("VoucherType", "VoucherType_Id", bLoadAllData)
@@ -705,11 +705,11 @@ End Class
         Return MyBase.GetByPrimaryKey(id)
     End Function
 
-    Public Overrides Function GetByRemoteID(ByVal remoteID As String) As BELMEVEL.BaseClasses.IBaseEntity
+    Public Overrides Function GetByRemoteID(ByVal remoteID As String) As IBaseEntity
         Return MyBase.GetByRemoteID(remoteID)
     End Function
 
-    Protected Overrides Function GetEntityFromDataRow(ByVal row As System.Data.DataRow) As BELMEVEL.BaseClasses.IBaseEntity
+    Protected Overrides Function GetEntityFromDataRow(ByVal row As System.Data.DataRow) As IBaseEntity
         Return New VoucherTypes(Me, row)
     End Function
 
@@ -737,7 +737,7 @@ End Class
 ''' An alternative name for an account group. It is stored as a child row linked to its owning
 ''' group.
 ''' </summary>
-<Serializable()> Public Class AliasAccountGroup : Inherits BELMEVEL.BaseClasses.BaseAliasEntity : Implements BELMEVEL.Masters.IAliasAccountGroup
+<Serializable()> Public Class AliasAccountGroup : Inherits BaseAliasEntity : Implements BELMEVEL.IAliasAccountGroup
 
 #Region " Class Ariables "
 
@@ -783,7 +783,7 @@ End Class
     Public Overloads Function Contains(ByVal name As String) As Boolean
 
         Dim I As Integer
-        Dim Child As BELMEVEL.Masters.IAliasAccountGroup
+        Dim Child As BELMEVEL.IAliasAccountGroup
 
         If Me.Name = name Then
             Return True
@@ -822,7 +822,7 @@ End Class
 ''' Child rows come from "AliasAccountGroup" keyed on "AliasAccountGroup_Id". They are linked to
 ''' the owner through the column named by OwnerEntityFieldName.
 ''' </summary>
-<Serializable()> Public Class AliasAccountGroupView : Inherits BELMEVEL.BaseClasses.BaseChildView : Implements BELMEVEL.Masters.IAliasAccountGroupView
+<Serializable()> Public Class AliasAccountGroupView : Inherits BaseChildView : Implements BELMEVEL.IAliasAccountGroupView
 
 #Region " Constructors "
     Public Sub New(ByVal owner As AccountGroup, ByVal bLoadAllData As Boolean)
@@ -851,7 +851,7 @@ End Class
             Return "AccountGroupName"
         End Get
     End Property
-    Protected Overrides Function GetEntityFromDataRow(ByVal row As System.Data.DataRow) As BELMEVEL.BaseClasses.IBaseEntity
+    Protected Overrides Function GetEntityFromDataRow(ByVal row As System.Data.DataRow) As IBaseEntity
         Return New AliasAccountGroup(Me, row)
     End Function
     Public Overrides Sub Delete()

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmSequence
-    Inherits BELMEVEL.Masters.MasterBaseNew
+    Inherits BELMEVEL.MasterBaseNew
 
     'Component overrides dispose to clean up component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

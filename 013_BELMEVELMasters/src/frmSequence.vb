@@ -327,7 +327,7 @@ Public Class frmSequence
     ' Interface Method to support Security. Returns a Guid to the specific record
     ' in the MultiUserSecurity table.
     '********************************************************************************
-    Public Function GetMultiUserSecurityID() As BELMEVEL.SharedSecurity.MultiUserSecurity Implements SharedSecurity.IMultiUserSecurity.GetMultiUserSecurityID
+    Public Function GetMultiUserSecurityID() As BELMEVEL.MultiUserSecurity Implements SharedSecurity.IMultiUserSecurity.GetMultiUserSecurityID
         Return SharedSecurity.MultiUserSecurity.Masters
     End Function
 

@@ -47,7 +47,7 @@ Partial Class frmStandardRate
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(576, 90)
         Me.Controls.Add(Me.lbl_ItemName)
-        Me.EnterKeyProcessingMode = BELMEVEL.Common.BaseDialog2.EnterKeyProcessingModes.OFF
+        Me.EnterKeyProcessingMode = BaseDialog2.EnterKeyProcessingModes.OFF
         Me.Name = "frmStandardRate"
         Me.Controls.SetChildIndex(Me.lbl_ItemName, 0)
         Me.ResumeLayout(False)

@@ -197,7 +197,7 @@ Partial Public Class frmStockItemAttributes
     ''' Implements IMultiUserSecurity. It returns a BELMEVEL.MultiUserSecurity value that identifies this
     ''' form.
     ''' </summary>
-    Public Function GetMultiUserSecurityID() As BELMEVEL.MultiUserSecurity Implements BELMEVEL.Interfaces.IMultiUserSecurity.GetMultiUserSecurityID
+    Public Function GetMultiUserSecurityID() As BELMEVEL.MultiUserSecurity Implements BELMEVEL.IMultiUserSecurity.GetMultiUserSecurityID
     End Function
 #End Region
 

@@ -3,7 +3,7 @@ Public Class frmTender
     Implements IDataEntry, IWindowID
 
 #Region "Variables"
-    Private tender As BELMEVEL.Masters.ITender
+    Private tender As BELMEVEL.ITender
 #End Region
 
 #Region "Fill Methods"
