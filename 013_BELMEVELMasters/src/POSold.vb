@@ -11,6 +11,7 @@ Friend Class frmPOSDetailsOLD
 End Class
 
 
+Namespace Global.BELMEVEL.UI.Controls
 ''' <summary>
 ''' A TableLayoutPanel that keeps a visibility flag per control name and per row index.
 ''' </summary>
@@ -52,6 +53,7 @@ Public Class MyTableLayoutPanel
     End Sub
 #End Region
 End Class
+End Namespace
 
 ''' <summary>
 ''' Stores one text value per grid column index, for a panel bound to a grid.

@@ -26,6 +26,6 @@ Partial Class frmLCMaster
     Friend WithEvents cmbUnder As BELMEVEL.UI.Controls.AutoCompleteCombo
     Private WithEvents chkMaterialReceivingDetails As Landevel.UI.XpCheckBox
     Private WithEvents chkCostingDetails As Landevel.UI.XpCheckBox
-    Friend WithEvents TableLayoutPanel1 As BELMEVEL.MyTableLayoutPanel
+    Friend WithEvents TableLayoutPanel1 As BELMEVEL.UI.Controls.MyTableLayoutPanel
 #End Region
 End Class

@@ -146,7 +146,7 @@ Partial Class frmTestLedger
     Friend WithEvents pnlTDSNatureOfPayment As System.Windows.Forms.Panel
     Friend WithEvents cboNatureofPayment As BELMEVEL.UI.Controls.AutoCompleteCombo
     Friend WithEvents chkIgnoreTDSExemptionLimit As Landevel.UI.XpCheckBox
-    Friend WithEvents tbTCS As BELMEVEL.MyTableLayoutPanel
+    Friend WithEvents tbTCS As BELMEVEL.UI.Controls.MyTableLayoutPanel
     Private WithEvents lblCommissionRate As System.Windows.Forms.Label
     Private WithEvents txtCommissionRate As Landevel.UI.XpTextBoxFilter
     Private WithEvents pnlDepreciation As Landevel.UI.XpGroupBox2
@@ -287,7 +287,7 @@ Partial Class frmTestLedger
         Me.pnlTDSNatureOfPayment = New System.Windows.Forms.Panel()
         Me.cboNatureofPayment = New BELMEVEL.UI.Controls.AutoCompleteCombo()
         Me.chkIgnoreTDSExemptionLimit = New Landevel.UI.XpCheckBox()
-        Me.tbTCS = New BELMEVEL.MyTableLayoutPanel()
+        Me.tbTCS = New BELMEVEL.UI.Controls.MyTableLayoutPanel()
         Me.lblCommissionRate = New System.Windows.Forms.Label()
         Me.txtCommissionRate = New Landevel.UI.XpTextBoxFilter()
         Me.pnlDepreciation = New Landevel.UI.XpGroupBox2()
