@@ -459,7 +459,7 @@ End Interface
     ''' Renames the group and saves it under the new name. Save then compares m_sID with an ID built
     ''' from the new name, so m_sID must already carry that name.
     ''' </summary>
-    Public Sub SaveAs(ByVal newName As String)
+    Public Sub SaveAs(ByVal newName As String) Implements IAccountGroup.SaveAs
         Dim newExists As Object
         Try
 
@@ -854,7 +854,7 @@ End Class
     ''' <summary>
     ''' Delegates to the template entity created by the constructor.
     ''' </summary>
-    Public Function GetXML() As String Implements IAccountGroupView.GetXML
+    Public Function GetXML() As String
         Try
 
             '<add/> Level 1

@@ -148,7 +148,7 @@ End Function
 Public Overrides Sub Delete()
 End Sub
 
-Public Function CreateAttachment() As IAttachment Implements IAttachmentView.CreateAttachment
+Public Function CreateAttachment() As IAttachment
 Return Nothing
 End Function
 

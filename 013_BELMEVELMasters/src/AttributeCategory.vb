@@ -15,7 +15,7 @@ Public Class AttributeCategory
 
     End Sub
 
-    Public ReadOnly Property View() As IAttributeCategoryView
+    Public ReadOnly Property View() As IAttributeCategoryView Implements IAttributeCategory.View
         Get
 
         End Get
@@ -30,13 +30,13 @@ Public Class AttributeCategory
     ''' </summary>
     Public Property [CategoryName]() As String Implements IAttributeCategory.CategoryName
 
-    Public ReadOnly Property CategoryDetails() As IAttributeCategoryDetailsView
+    Public ReadOnly Property CategoryDetails() As IAttributeCategoryDetailsView Implements IAttributeCategory.CategoryDetails
         Get
 
         End Get
     End Property
 
-    Public Function CreateCategoryDetailsRow() As IAttributeCategoryDetails
+    Public Function CreateCategoryDetailsRow() As IAttributeCategoryDetails Implements IAttributeCategory.CreateCategoryDetailsRow
 
     End Function
 
@@ -48,7 +48,7 @@ Public Class AttributeCategory
 
     End Function
 
-    Public Function Contains(ByVal Name As String) As Boolean
+    Public Function Contains(ByVal Name As String) As Boolean Implements IAttributeCategory.Contains
 
     End Function
 

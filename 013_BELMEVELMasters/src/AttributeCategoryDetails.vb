@@ -20,7 +20,7 @@ Public Class AttributeCategoryDetails
     ''' </summary>
     Public Property ChildValue() As String Implements IAttributeCategoryDetails.ChildValue
 
-    Public ReadOnly Property View() As IAttributeCategoryDetailsView
+    Public ReadOnly Property View() As IAttributeCategoryDetailsView Implements IAttributeCategoryDetails.View
         Get
 
         End Get
@@ -38,7 +38,7 @@ Public Class AttributeCategoryDetails
 
     End Function
 
-    Public Function Contains(ByVal Value As String) As Boolean
+    Public Function Contains(ByVal Value As String) As Boolean Implements IAttributeCategoryDetails.Contains
 
     End Function
 

@@ -27,15 +27,15 @@ Public Class Attributes
 
     End Sub
 
-    Public Property Description() As String
+    Public Property Description() As String Implements IAttributes.Description
 
-    Public ReadOnly Property ColumnName() As String
+    Public ReadOnly Property ColumnName() As String Implements IAttributes.ColumnName
         Get
 
         End Get
     End Property
 
-    Public Property Name() As String
+    Public Property Name() As String Implements IAttributes.Name
         Get
 
         End Get
@@ -47,7 +47,7 @@ Public Class Attributes
     ''' <summary>
     ''' RemoteID has no setter, so callers can read it but not assign it.
     ''' </summary>
-    Public ReadOnly Property RemoteID() As String
+    Public ReadOnly Property RemoteID() As String Implements IAttributes.RemoteID
         Get
 
         End Get
@@ -65,7 +65,7 @@ Public Class Attributes
         End Set
     End Property
 
-    Public ReadOnly Property View() As IAttributesView
+    Public ReadOnly Property View() As IAttributesView Implements IAttributes.View
         Get
 
         End Get
@@ -87,7 +87,7 @@ Public Class Attributes
 
     End Sub
 
-    Public Sub SaveAs(ByVal newName As String)
+    Public Sub SaveAs(ByVal newName As String) Implements IAttributes.SaveAs
 
     End Sub
 
@@ -139,13 +139,13 @@ Public Class Attributes
 
     End Function
 
-    Public ReadOnly Property Category() As IAttributeCategoryView
+    Public ReadOnly Property Category() As IAttributeCategoryView Implements IAttributes.Category
         Get
 
         End Get
     End Property
 
-    Public Function CreateCategoryRow() As IAttributeCategory
+    Public Function CreateCategoryRow() As IAttributeCategory Implements IAttributes.CreateCategoryRow
 
     End Function
 

@@ -38,29 +38,29 @@ Public MustInherit Class BaseChildEntity : Inherits BaseEntity : Implements IBas
 #End Region
 
 #Region "Public methods"
-	Public Overridable Sub Save(ByVal parentId As Integer)
+	Public Overridable Sub Save(ByVal parentId As Integer) Implements IBaseChildEntity.Save
 	End Sub
 
-	Public Overridable Function IsValid() As Boolean
+	Public Overridable Function IsValid() As Boolean Implements IBaseChildEntity.IsValid
 		Return False
 	End Function
 
-       Public Overridable Sub Delete()
+       Public Overridable Sub Delete() Implements IBaseChildEntity.Delete
        End Sub
 
        ''' <summary>
        ''' Declared Overridable and bound to IBaseEntity.GetXML, so a call made through the
        ''' interface reaches the subclass override.
        ''' </summary>
-       Public Overridable Function GetXML() As String Implements IBaseEntity.GetXML
+       Public Overridable Function GetXML() As String Implements IBaseEntity.GetXML, IXML.GetXML
            Return ""
        End Function
 
-       Public Overridable Function GetXElement() As System.Xml.Linq.XElement
+       Public Overridable Function GetXElement() As System.Xml.Linq.XElement Implements IXML.GetXElement
            Return Nothing
        End Function
 
-       Public Overridable Function LoadXML(ByVal doc As String) As Boolean
+       Public Overridable Function LoadXML(ByVal doc As String) As Boolean Implements IXML.LoadXML
            Return False
        End Function
 

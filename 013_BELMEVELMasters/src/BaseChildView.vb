@@ -16,7 +16,7 @@ Public MustInherit Class BaseChildView : Inherits BaseView : Implements IBaseChi
 	''' Friend limits this to code in the same assembly, while Overridable lets each child view
 	''' report its own owner.
 	''' </summary>
-	Friend Overridable ReadOnly Property OwnerEntity() As IBaseEntity
+	Friend Overridable ReadOnly Property OwnerEntity() As IBaseEntity Implements IBaseChildView.OwnerEntity
 		Get
 			Return Nothing
 		End Get
@@ -51,7 +51,7 @@ Public MustInherit Class BaseChildView : Inherits BaseView : Implements IBaseChi
 	Public Sub Update(ByVal parentID As Integer) Implements IBaseChildView.Update
 	End Sub
 
-	Public Overridable Sub Delete()
+	Public Overridable Sub Delete() Implements IBaseChildView.Delete
 	End Sub
 
 #End Region

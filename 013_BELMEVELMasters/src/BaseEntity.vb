@@ -35,7 +35,7 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
 
 #Region "Property with out Definition"
     ''' <summary>Property to find if entity is being saved</summary>
-    Public Property IsSaving() As Boolean
+    Public Property IsSaving() As Boolean Implements IBaseEntity.IsSaving
         Get
             Return False
         End Get
@@ -44,7 +44,7 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
         End Set
     End Property
 
-    Public Overridable Property ErrorMessages() As System.Collections.ArrayList
+    Public Overridable Property ErrorMessages() As System.Collections.ArrayList Implements IBaseEntity.ErrorMessages
         Get
             Return Nothing
         End Get
@@ -56,25 +56,25 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
 #End Region
 
 #Region "Property With Definition"
-    Public ReadOnly Property GUID() As String
+    Public ReadOnly Property GUID() As String Implements IBaseEntity.GUID
         Get
             Return ""
         End Get
     End Property
 
-    Public Overridable ReadOnly Property PrimaryKey() As Integer
+    Public Overridable ReadOnly Property PrimaryKey() As Integer Implements IBaseEntity.PrimaryKey
         Get
             Return Nothing
         End Get
     End Property
 
-    Public ReadOnly Property IsAddMode() As Boolean Implements IBaseEntity.IsAddMode
+    Public ReadOnly Property IsAddMode() As Boolean
         Get
             Return False
         End Get
     End Property
 
-    Public Property UDF(ByVal name As String) As Object
+    Public Property UDF(ByVal name As String) As Object Implements IBaseEntity.UDF
         Get
             Return Nothing
         End Get
@@ -97,7 +97,7 @@ Public Function CompareTo(ByVal compareToEntity As Object) As Integer Implements
 Return Nothing
     End Function
 
-    Protected Overridable Function GetView() As IBaseView Implements IBaseEntity.GetView
+    Protected Overridable Function GetView() As IBaseView
         Return Nothing
     End Function
 

@@ -62,14 +62,14 @@ End Sub
 #End Region
 
 #Region "Public methods"
-Public Overridable Sub Reload()
+Public Overridable Sub Reload() Implements IBaseMasterEntity.Reload
 
 End Sub
 
     Protected Friend Overridable Sub PostSaveSucceededProcess() Implements IBaseMasterEntity.PostSaveSucceededProcess
     End Sub
 
-    Public Overrides Function Equals(ByVal obj As Object) As Boolean
+    Public Overrides Function Equals(ByVal obj As Object) As Boolean Implements IBaseMasterEntity.Equals
         Return False
     End Function
 
@@ -77,23 +77,23 @@ End Sub
     ''' Declared Overridable and bound to IBaseEntity.GetXML, so interface callers reach the
     ''' subclass version.
     ''' </summary>
-    Public Overridable Function GetXML() As String Implements IBaseEntity.GetXML
+    Public Overridable Function GetXML() As String Implements  IXML.GetXML
         Return ""
     End Function
 
-    Public Overridable Function LoadXML(ByVal doc As String) As Boolean
+    Public Overridable Function LoadXML(ByVal doc As String) As Boolean Implements IXML.LoadXML
         Return False
     End Function
 
-    Public Overridable Sub Delete()
+    Public Overridable Sub Delete() Implements IBaseMasterEntity.Delete
 
     End Sub
 
-    Public Overridable Function IsValid() As Boolean
+    Public Overridable Function IsValid() As Boolean Implements IBaseMasterEntity.IsValid
         Return False
     End Function
 
-    Public Overridable Sub Save()
+    Public Overridable Sub Save() Implements IBaseMasterEntity.Save
 
     End Sub
 
@@ -107,7 +107,7 @@ End Sub
 
     End Sub
 
-Public Function CopyTo(ByVal PrimaryKey As Integer, ByVal DestinationCompany As ICompanyAccount) As Boolean Implements IBaseMasterEntity.CopyTo
+Public Function CopyTo(ByVal PrimaryKey As Integer, ByVal DestinationCompany As ICompanyAccount) As Boolean
 Return False
 End Function
 
@@ -128,7 +128,7 @@ End Function
     ''' Get XElement Object for the current object.
     ''' </summary>
     ''' <returns></returns>
-    Public Overridable Function GetXElement() As System.Xml.Linq.XElement Implements Interfaces.IBaseEntity.GetXElement
+    Public Overridable Function GetXElement() As System.Xml.Linq.XElement Implements  IXML.GetXElement
         Return Nothing
     End Function
 

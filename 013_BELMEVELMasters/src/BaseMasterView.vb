@@ -68,7 +68,7 @@ Public MustInherit Class BaseMasterView
 
 #Region " Public Methods "
 
-    Public Function GetDataRowByRemoteID(ByVal remoteID As String) As DataRow
+    Public Function GetDataRowByRemoteID(ByVal remoteID As String) As DataRow Implements IBaseMasterView.GetDataRowByRemoteID
 
     End Function
     Public Overridable Function GetByRemoteID(ByVal remoteID As String) As IBaseEntity Implements IBaseMasterView.GetByRemoteID

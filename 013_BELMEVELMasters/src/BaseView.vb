@@ -79,7 +79,7 @@ Public MustInherit Class BaseView
     Private WithEvents m_dataTable As DataTable
 
     '''<summary>Gets the data table that underlies the view.</summary>
-    Protected Friend Overridable Property DataTable() As DataTable
+    Protected Friend Overridable Property DataTable() As DataTable Implements IBaseView.DataTable
         Get
 
         End Get
@@ -183,7 +183,7 @@ Public MustInherit Class BaseView
     ''' This is the same primary-key lookup as GetEntity(index), cast to T. An entity of another
     ''' type throws InvalidCastException.
     ''' </summary>
-    Public Function GetEntity(Of T As IBaseEntity)(ByVal index As Integer) As T
+    Public Function GetEntity(Of T As IBaseEntity)(ByVal index As Integer) As T Implements IBaseView.GetEntity
         Return CType(CType(GetEntity(index), Object), T)
     End Function 'GetEntity
 
@@ -255,11 +255,11 @@ Public MustInherit Class BaseView
 #Region " IBaseView Members "
 
 
-    Public Function GetDataRowByPrimaryKey(ByVal id As Object) As DataRow
+    Public Function GetDataRowByPrimaryKey(ByVal id As Object) As DataRow Implements IBaseView.GetDataRowByPrimaryKey
 
     End Function
 
-    Public Overridable Function Contains(ByVal id As Object) As Boolean
+    Public Overridable Function Contains(ByVal id As Object) As Boolean Implements IBaseView.Contains
 
     End Function
 
@@ -271,19 +271,19 @@ Public MustInherit Class BaseView
     End Property
 
 
-    Public ReadOnly Property ChildList() As ArrayList
+    Public ReadOnly Property ChildList() As ArrayList Implements IBaseView.ChildList
         Get
 
         End Get
     End Property
 
 
-    Public Function GetByPrimaryKey(Of T As IBaseEntity)(ByVal primaryKey As Integer) As T
+    Public Function GetByPrimaryKey(Of T As IBaseEntity)(ByVal primaryKey As Integer) As T Implements IBaseView.GetByPrimaryKey
     End Function
 
     Public MustOverride Function GetByPrimaryKey(ByVal primaryKey As Integer) As IBaseEntity Implements IBaseView.GetByPrimaryKey
 
-    Friend ReadOnly Property ConnectionToken() As String
+    Friend ReadOnly Property ConnectionToken() As String Implements IBaseView.ConnectionToken
         Get
 
         End Get

@@ -151,7 +151,7 @@ End Class
 	Public Property HasStockItem() As Boolean Implements IBudgetPeriod.HasStockItem
 	Public Property StartingFrom() As Date Implements IBudgetPeriod.StartingFrom
 
-	Public ReadOnly Property BudgetID() As Integer
+	Public ReadOnly Property BudgetID() As Integer Implements IBudgetPeriod.BudgetID
 		Get
 			' This reads the parent key from the column named by the view's OwnerEntityFieldName.
 			' CType throws if that column holds DBNull.
@@ -168,7 +168,7 @@ End Class
 	Protected Overrides Function GetView() As Common.IBaseView
 
 	End Function
-	Public Function Contains(ByVal dateRange As String) As Boolean Implements IBudgetPeriod.Contains
+	Public Function Contains(ByVal dateRange As String) As Boolean
 		Return InternalContains(dateRange)
 	End Function
 	Public Overrides Function IsValid() As Boolean
@@ -371,7 +371,7 @@ End Class
 	End Function
 	Public Property Amount() As Decimal Implements BELMEVEL.IBudgetStockItem.Amount
 	Public Property IsTransaction() As Boolean Implements BELMEVEL.IBudgetStockItem.IsTransaction
-	Public ReadOnly Property BudgetPeriodID() As Integer Implements BELMEVEL.IBudgetTransactionHelper.BudgetPeriodID
+	Public ReadOnly Property BudgetPeriodID() As Integer Implements BELMEVEL.IBudgetTransactionHelper.BudgetPeriodID, IBudgetStockItem.BudgetPeriodID
 		Get
 
 		End Get
@@ -495,7 +495,7 @@ End Class
         Return CType((CType(TPPIAPIManager.GetInstance, IManager).View(TABLE_COST_CENTRE_CLASSES, TABLE_COST_CENTRE_CLASSES_ALIAS)), ICostCentreClassView)
     End Function
 
-    Public ReadOnly Property RemoteID() As String Implements BELMEVEL.IRemotable.RemoteID
+    Public ReadOnly Property RemoteID() As String Implements BELMEVEL.IRemotable.RemoteID, ICostCentreClass.RemoteID
         Get
         End Get
     End Property
@@ -544,7 +544,7 @@ End Class
     ''' 0 of the row and InternalChange needs both the old and the new name. The notification is in
     ''' Finally, so it fires even when the rename throws.
     ''' </summary>
-    Public Sub SaveAs(ByVal newName As String) Implements IMasterEntity.SaveAs
+    Public Sub SaveAs(ByVal newName As String) Implements IMasterEntity.SaveAs, ICostCentreClass.SaveAs
 
         Dim orignalName As String = Me.CostCentreClassName
         Try
@@ -887,7 +887,7 @@ End Class
 
 #Region "GETXML method"
 
-    Public Function GetXML() As String Implements BELMEVEL.ICostCentreClassView.GetXML
+    Public Function GetXML() As String
         Dim resultstring As String
 
         ' Fixed header text, independent of the rows in the view.

@@ -154,7 +154,7 @@
         If InternalSave() = True Then MyBase.Save()
     End Sub
 
-    Public Sub SaveAs(ByVal newName As String)
+    Public Sub SaveAs(ByVal newName As String) Implements IBudget.SaveAs
         ' The base SaveAs runs first. The new name is set before Save so that the stored record
         ' carries it.
         MyBase.SaveAs()

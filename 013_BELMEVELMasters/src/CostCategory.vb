@@ -147,7 +147,7 @@ Imports UtilityLibrary.Utility
     ''' describes the record as loaded. This path calls MyBase.Save directly, so InternalSave
     ''' does not run: AlterID is left as is and aliases are not saved here.
     ''' </summary>
-    Public Sub SaveAs(ByVal newName As String)
+    Public Sub SaveAs(ByVal newName As String) Implements ICostCategory.SaveAs
         ' Do the validation that would happen automatically in Save
         ' Check access permission
         HasPermissionToSave()
@@ -256,7 +256,7 @@ Imports UtilityLibrary.Utility
     ''' The new alias is created in the alias view held by this entity's View. InternalSave
     ''' saves that same collection under this record's key.
     ''' </summary>
-    Public Function CreateAliasRow() As IAliasCostCategory
+    Public Function CreateAliasRow() As IAliasCostCategory Implements ICostCategory.CreateAliasRow
         Return View.Alias.CreateAliasCostCategory()
     End Function
 
@@ -381,7 +381,7 @@ End Class
     ''' <summary>
     ''' Read permission is checked before any data is turned into XML.
     ''' </summary>
-    Public Function GetXML() As String Implements ICostCategoryView.GetXML
+    Public Function GetXML() As String
         ' Check access permission
         HasReadPermission()
 

@@ -151,9 +151,9 @@ Imports UtilityLibrary.Utility
     ''' RefreshID and Childs are auto-properties held on this object only, outside the field
     ''' store.
     ''' </summary>
-    Public Property RefreshID() As eRefreshID Implements ICostCentre.RefreshID
+    Public Property RefreshID() As eRefreshID
 
-    Public Property Childs() As String Implements ICostCentre.Childs
+    Public Property Childs() As String
 
 #End Region
 
@@ -186,7 +186,7 @@ Imports UtilityLibrary.Utility
     ''' record as loaded. MyBase.Save is called directly, so InternalSave, with its AlterID
     ''' change and alias save, does not run.
     ''' </summary>
-    Public Sub SaveAs(ByVal newName As String)
+    Public Sub SaveAs(ByVal newName As String) Implements ICostCentre.SaveAs
         ' Do the validation that would happen automatically in Save
         ' Check access permission
         HasPermissionToSave()
@@ -322,7 +322,7 @@ Imports UtilityLibrary.Utility
 
 #Region " Alias Object Accessor "
 
-    Public Function CreateAliasRow() As IAliasCostCentre
+    Public Function CreateAliasRow() As IAliasCostCentre Implements ICostCentre.CreateAliasRow
         Return View.Alias.CreateAliasCostCentre()
     End Function
 
@@ -450,7 +450,7 @@ End Class
     ''' <summary>
     ''' Read permission is checked before any data is turned into XML.
     ''' </summary>
-    Public Function GetXML() As String Implements ICostCentreView.GetXML
+    Public Function GetXML() As String
         ' Check access permission
         HasReadPermission()
 

@@ -673,7 +673,7 @@ Public Class ItemAttributeValueList
         End Set
     End Property
 
-    Public Property UnitType() As IUnitOfMeasure Implements IItemAttributeValueList.UnitType
+    Public Property UnitType() As IUnitOfMeasure
         Get
         End Get
         Set(ByVal value As IUnitOfMeasure)

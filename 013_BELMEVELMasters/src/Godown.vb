@@ -42,7 +42,7 @@ Public Class Godown
         End Get
     End Property
 
-    Public ReadOnly Property RemoteID() As String Implements IBaseEntity.RemoteID
+    Public ReadOnly Property RemoteID() As String Implements IBaseEntity.RemoteID, IGodown.RemoteID
         Get
 
         End Get
@@ -145,13 +145,13 @@ Public Class Godown
     ''' The permission check runs first. Because it is a Sub with no result, it can refuse only by
     ''' throwing, and nothing after it then runs.
     ''' </summary>
-    Public Overrides Sub Delete() Implements IBaseEntity.Delete
+    Public Overrides Sub Delete()
 
         HasPermissionToDelete()
 
     End Sub
 
-    Public Overrides Function IsValid() As Boolean Implements IBaseEntity.IsValid
+    Public Overrides Function IsValid() As Boolean
 
         Return InternalIsValid()
 
@@ -160,13 +160,13 @@ Public Class Godown
     ''' <summary>
     ''' Save only calls InternalSave, whose Boolean result is not returned to the caller.
     ''' </summary>
-    Public Overrides Sub Save() Implements IBaseEntity.Save
+    Public Overrides Sub Save()
 
         InternalSave()
 
     End Sub
 
-    Public Sub SaveAs(ByVal newName As String)
+    Public Sub SaveAs(ByVal newName As String) Implements IGodown.SaveAs
 
     End Sub
 
@@ -217,7 +217,7 @@ Public Class Godown
 
 #Region " Child object factories "
 
-    Public Function CreateAliasRow() As IAliasGodown
+    Public Function CreateAliasRow() As IAliasGodown Implements IGodown.CreateAliasRow
     End Function
     ''' <summary>
     ''' The brackets are required because Alias is a Visual Basic keyword.

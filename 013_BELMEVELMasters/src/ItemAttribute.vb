@@ -60,13 +60,13 @@ Partial Public Class ItemAttribute
 
 #Region " Properties "
 
-    Public ReadOnly Property View() As IItemAttributeView
+    Public ReadOnly Property View() As IItemAttributeView Implements IItemAttribute.View
         Get
             Return Nothing
         End Get
     End Property
 
-    Public ReadOnly Property RemoteID() As String
+    Public ReadOnly Property RemoteID() As String Implements IItemAttribute.RemoteID
         Get
             Return Nothing
         End Get
@@ -80,7 +80,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property AdditionalUnits() As Integer
+    Public Property AdditionalUnits() As Integer Implements IItemAttribute.AdditionalUnits
         Get
             Return 0
         End Get
@@ -88,7 +88,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property BasicQty() As Decimal
+    Public Property BasicQty() As Decimal Implements IItemAttribute.BasicQty
         Get
             Return Nothing
         End Get
@@ -96,7 +96,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property BaseUnits() As Integer
+    Public Property BaseUnits() As Integer Implements IItemAttribute.BaseUnits
         Get
             Return 0
         End Get
@@ -104,7 +104,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property CategoryID() As Integer
+    Public Property CategoryID() As Integer Implements IItemAttribute.CategoryID
         Get
             Return 0
         End Get
@@ -112,7 +112,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property Conversion() As Decimal
+    Public Property Conversion() As Decimal Implements IItemAttribute.Conversion
         Get
             Return Nothing
         End Get
@@ -120,7 +120,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property CostingMethod() As eStockItemCostingMethod
+    Public Property CostingMethod() As eStockItemCostingMethod Implements IItemAttribute.CostingMethod
         Get
             Return Nothing
         End Get
@@ -128,7 +128,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property Denominator() As Decimal
+    Public Property Denominator() As Decimal Implements IItemAttribute.Denominator
         Get
             Return Nothing
         End Get
@@ -136,7 +136,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property Description() As String
+    Public Property Description() As String Implements IItemAttribute.Description
         Get
             Return Nothing
         End Get
@@ -144,7 +144,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property ExpiryDates() As Boolean
+    Public Property ExpiryDates() As Boolean Implements IItemAttribute.ExpiryDates
         Get
             Return False
         End Get
@@ -152,7 +152,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property IgnoreNegativeStock() As Boolean
+    Public Property IgnoreNegativeStock() As Boolean Implements IItemAttribute.IgnoreNegativeStock
         Get
             Return False
         End Get
@@ -160,7 +160,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property IgnorePhysicalDifference() As Boolean
+    Public Property IgnorePhysicalDifference() As Boolean Implements IItemAttribute.IgnorePhysicalDifference
         Get
             Return False
         End Get
@@ -168,7 +168,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property IsDefaultLedgers() As Boolean
+    Public Property IsDefaultLedgers() As Boolean Implements IItemAttribute.IsDefaultLedgers
         Get
             Return False
         End Get
@@ -176,7 +176,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property ItemAttributeName() As String
+    Public Property ItemAttributeName() As String Implements IItemAttribute.ItemAttributeName
         Get
             Return Nothing
         End Get
@@ -184,7 +184,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property MaintainBatches() As Boolean
+    Public Property MaintainBatches() As Boolean Implements IItemAttribute.MaintainBatches
         Get
             Return False
         End Get
@@ -192,7 +192,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property ParentGroupID() As Integer
+    Public Property ParentGroupID() As Integer Implements IItemAttribute.ParentGroupID
         Get
             Return 0
         End Get
@@ -200,7 +200,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property RateOfExcise() As Decimal
+    Public Property RateOfExcise() As Decimal Implements IItemAttribute.RateOfExcise
         Get
             Return Nothing
         End Get
@@ -208,7 +208,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property Remarks() As String
+    Public Property Remarks() As String Implements IItemAttribute.Remarks
         Get
             Return Nothing
         End Get
@@ -216,7 +216,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property TariffType() As String
+    Public Property TariffType() As String Implements IItemAttribute.TariffType
         Get
             Return Nothing
         End Get
@@ -224,7 +224,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property TrackDateOfMfg() As Boolean
+    Public Property TrackDateOfMfg() As Boolean Implements IItemAttribute.TrackDateOfMfg
         Get
             Return False
         End Get
@@ -232,7 +232,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property TreatPurchasesAsConsumed() As Boolean
+    Public Property TreatPurchasesAsConsumed() As Boolean Implements IItemAttribute.TreatPurchasesAsConsumed
         Get
             Return False
         End Get
@@ -240,7 +240,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property TreatRejectsAsScrap() As Boolean
+    Public Property TreatRejectsAsScrap() As Boolean Implements IItemAttribute.TreatRejectsAsScrap
         Get
             Return False
         End Get
@@ -248,7 +248,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property TreatSalesAsManufactured() As Boolean
+    Public Property TreatSalesAsManufactured() As Boolean Implements IItemAttribute.TreatSalesAsManufactured
         Get
             Return False
         End Get
@@ -256,7 +256,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property UseExpiredBatches() As Boolean
+    Public Property UseExpiredBatches() As Boolean Implements IItemAttribute.UseExpiredBatches
         Get
             Return False
         End Get
@@ -264,7 +264,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property ValuationMethod() As eStockItemValuationMethod
+    Public Property ValuationMethod() As eStockItemValuationMethod Implements IItemAttribute.ValuationMethod
         Get
             Return Nothing
         End Get
@@ -272,7 +272,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property VAT() As Decimal
+    Public Property VAT() As Decimal Implements IItemAttribute.VAT
         Get
             Return Nothing
         End Get
@@ -280,7 +280,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property IsMRPInclOfTax() As Boolean
+    Public Property IsMRPInclOfTax() As Boolean Implements IItemAttribute.IsMRPInclOfTax
         Get
             Return False
         End Get
@@ -288,7 +288,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property RateOfMRP() As Decimal
+    Public Property RateOfMRP() As Decimal Implements IItemAttribute.RateOfMRP
         Get
             Return Nothing
         End Get
@@ -296,7 +296,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property StockGroup() As IStockGroup
+    Public Property StockGroup() As IStockGroup Implements IItemAttribute.StockGroup
         Get
             Return Nothing
         End Get
@@ -304,7 +304,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property StockCategory() As IStockCategory
+    Public Property StockCategory() As IStockCategory Implements IItemAttribute.StockCategory
         Get
             Return Nothing
         End Get
@@ -312,7 +312,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property BaseUnitOfMeasure() As IUnitOfMeasure
+    Public Property BaseUnitOfMeasure() As IUnitOfMeasure Implements IItemAttribute.BaseUnitOfMeasure
         Get
             Return Nothing
         End Get
@@ -320,7 +320,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property AdditionalUnitOfMeasure() As IUnitOfMeasure
+    Public Property AdditionalUnitOfMeasure() As IUnitOfMeasure Implements IItemAttribute.AdditionalUnitOfMeasure
         Get
             Return Nothing
         End Get
@@ -328,7 +328,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property Warranty() As IWarranty
+    Public Property Warranty() As IWarranty Implements IItemAttribute.Warranty
         Get
             Return Nothing
         End Get
@@ -336,7 +336,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property HasWarrantyPeriod() As Boolean
+    Public Property HasWarrantyPeriod() As Boolean Implements IItemAttribute.HasWarrantyPeriod
         Get
             Return False
         End Get
@@ -344,7 +344,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property AllowCommission() As Boolean
+    Public Property AllowCommission() As Boolean Implements IItemAttribute.AllowCommission
         Get
             Return False
         End Get
@@ -360,7 +360,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property TrackSerialNumbers() As Boolean
+    Public Property TrackSerialNumbers() As Boolean Implements IItemAttribute.TrackSerialNumbers
         Get
             Return False
         End Get
@@ -368,7 +368,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property HSNCode() As String
+    Public Property HSNCode() As String Implements IItemAttribute.HSNCode
         Get
             Return Nothing
         End Get
@@ -376,7 +376,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property BarCodeType() As eBarcodeSymbology
+    Public Property BarCodeType() As eBarcodeSymbology Implements IItemAttribute.BarCodeType
         Get
             Return Nothing
         End Get
@@ -384,7 +384,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property IsNotDiscountable() As Boolean
+    Public Property IsNotDiscountable() As Boolean Implements IItemAttribute.IsNotDiscountable
         Get
             Return False
         End Get
@@ -392,7 +392,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property NettWeight() As Decimal
+    Public Property NettWeight() As Decimal Implements IItemAttribute.NettWeight
         Get
             Return Nothing
         End Get
@@ -400,7 +400,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property GrossWeight() As Decimal
+    Public Property GrossWeight() As Decimal Implements IItemAttribute.GrossWeight
         Get
             Return Nothing
         End Get
@@ -408,7 +408,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property Supplier() As ILedger
+    Public Property Supplier() As ILedger Implements IItemAttribute.Supplier
         Get
             Return Nothing
         End Get
@@ -416,7 +416,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property Unit2() As IUnitOfMeasure
+    Public Property Unit2() As IUnitOfMeasure Implements IItemAttribute.Unit2
         Get
             Return Nothing
         End Get
@@ -424,7 +424,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property Unit3() As IUnitOfMeasure
+    Public Property Unit3() As IUnitOfMeasure Implements IItemAttribute.Unit3
         Get
             Return Nothing
         End Get
@@ -432,7 +432,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property IsTraderExcise() As Boolean
+    Public Property IsTraderExcise() As Boolean Implements IItemAttribute.IsTraderExcise
         Get
             Return False
         End Get
@@ -440,7 +440,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property UseForExciseManufacturing() As Boolean
+    Public Property UseForExciseManufacturing() As Boolean Implements IItemAttribute.UseForExciseManufacturing
         Get
             Return False
         End Get
@@ -448,7 +448,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property Bin() As String
+    Public Property Bin() As String Implements IItemAttribute.Bin
         Get
             Return Nothing
         End Get
@@ -456,7 +456,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property Brand() As IBrand
+    Public Property Brand() As IBrand Implements IItemAttribute.Brand
         Get
             Return Nothing
         End Get
@@ -464,7 +464,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property Manufacturer() As IManufacturer
+    Public Property Manufacturer() As IManufacturer Implements IItemAttribute.Manufacturer
         Get
             Return Nothing
         End Get
@@ -472,7 +472,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property Model() As String
+    Public Property Model() As String Implements IItemAttribute.Model
         Get
             Return Nothing
         End Get
@@ -480,7 +480,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property CommissionFixedAmount() As Decimal
+    Public Property CommissionFixedAmount() As Decimal Implements IItemAttribute.CommissionFixedAmount
         Get
             Return Nothing
         End Get
@@ -488,7 +488,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property CommissionMaximumAmount() As Decimal
+    Public Property CommissionMaximumAmount() As Decimal Implements IItemAttribute.CommissionMaximumAmount
         Get
             Return Nothing
         End Get
@@ -496,7 +496,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property CommissionPercentageOfSale() As Decimal
+    Public Property CommissionPercentageOfSale() As Decimal Implements IItemAttribute.CommissionPercentageOfSale
         Get
             Return Nothing
         End Get
@@ -504,7 +504,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property HasSubstituteItem() As Boolean
+    Public Property HasSubstituteItem() As Boolean Implements IItemAttribute.HasSubstituteItem
         Get
             Return False
         End Get
@@ -512,7 +512,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property IsInActive() As Boolean
+    Public Property IsInActive() As Boolean Implements IItemAttribute.IsInActive
         Get
             Return False
         End Get
@@ -520,7 +520,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property IsRateInclusiveOfVAT() As Boolean
+    Public Property IsRateInclusiveOfVAT() As Boolean Implements IItemAttribute.IsRateInclusiveOfVAT
         Get
             Return False
         End Get
@@ -528,7 +528,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property IsSetComponents() As Boolean
+    Public Property IsSetComponents() As Boolean Implements IItemAttribute.IsSetComponents
         Get
             Return False
         End Get
@@ -536,7 +536,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property IsStandardRates() As Boolean
+    Public Property IsStandardRates() As Boolean Implements IItemAttribute.IsStandardRates
         Get
             Return False
         End Get
@@ -544,7 +544,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property IsItemKit() As Boolean
+    Public Property IsItemKit() As Boolean Implements IItemAttribute.IsItemKit
         Get
             Return False
         End Get
@@ -552,7 +552,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property PrintItemKitDetailsSeparately() As Boolean
+    Public Property PrintItemKitDetailsSeparately() As Boolean Implements IItemAttribute.PrintItemKitDetailsSeparately
         Get
             Return False
         End Get
@@ -560,7 +560,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property CalculatePriceBasedOnItemKitDetails() As Boolean
+    Public Property CalculatePriceBasedOnItemKitDetails() As Boolean Implements IItemAttribute.CalculatePriceBasedOnItemKitDetails
         Get
             Return False
         End Get
@@ -568,7 +568,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property ShowImage() As Boolean
+    Public Property ShowImage() As Boolean Implements IItemAttribute.ShowImage
         Get
             Return False
         End Get
@@ -582,7 +582,7 @@ Partial Public Class ItemAttribute
         End Get
     End Property
 
-    Public Property SupplierItemName() As String
+    Public Property SupplierItemName() As String Implements IItemAttribute.SupplierItemName
         Get
             Return Nothing
         End Get
@@ -590,7 +590,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property IncludeNameInStockItemName() As Boolean
+    Public Property IncludeNameInStockItemName() As Boolean Implements IItemAttribute.IncludeNameInStockItemName
         Get
             Return False
         End Get
@@ -598,7 +598,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property UnitForPrinting() As eUnitForPrinting
+    Public Property UnitForPrinting() As eUnitForPrinting Implements IItemAttribute.UnitForPrinting
         Get
             Return Nothing
         End Get
@@ -606,7 +606,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property TypeOfItem() As ITypeOfItem
+    Public Property TypeOfItem() As ITypeOfItem Implements IItemAttribute.TypeOfItem
         Get
             Return Nothing
         End Get
@@ -614,7 +614,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property ExciseMfgAbetment() As Decimal
+    Public Property ExciseMfgAbetment() As Decimal Implements IItemAttribute.ExciseMfgAbetment
         Get
             Return Nothing
         End Get
@@ -622,7 +622,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property ExciseMfgAvgContentPerPkg() As Decimal
+    Public Property ExciseMfgAvgContentPerPkg() As Decimal Implements IItemAttribute.ExciseMfgAvgContentPerPkg
         Get
             Return Nothing
         End Get
@@ -630,7 +630,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property ExciseMfgChapterSubHeading() As String
+    Public Property ExciseMfgChapterSubHeading() As String Implements IItemAttribute.ExciseMfgChapterSubHeading
         Get
             Return Nothing
         End Get
@@ -638,7 +638,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property ExciseMfgIdentificationMark() As String
+    Public Property ExciseMfgIdentificationMark() As String Implements IItemAttribute.ExciseMfgIdentificationMark
         Get
             Return Nothing
         End Get
@@ -646,7 +646,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property ExciseMfgItemName() As String
+    Public Property ExciseMfgItemName() As String Implements IItemAttribute.ExciseMfgItemName
         Get
             Return Nothing
         End Get
@@ -654,7 +654,7 @@ Partial Public Class ItemAttribute
         End Set
     End Property
 
-    Public Property IsCostCentresOn() As Boolean
+    Public Property IsCostCentresOn() As Boolean Implements IItemAttribute.IsCostCentresOn
         Get
             Return False
         End Get
@@ -706,7 +706,7 @@ Partial Public Class ItemAttribute
     Public Overrides Sub Save()
     End Sub
 
-    Public Sub SaveAs(ByVal newName As String)
+    Public Sub SaveAs(ByVal newName As String) Implements IItemAttribute.SaveAs
     End Sub
 
     Protected Overrides Function GetView() As IBaseView
@@ -731,91 +731,91 @@ Partial Public Class ItemAttribute
 
 #Region " Details "
 
-    Public Function CreateAttributesDetailsRow() As IItemAttributeDetail
+    Public Function CreateAttributesDetailsRow() As IItemAttributeDetail Implements IItemAttribute.CreateAttributesDetailsRow
         Return Nothing
     End Function
 
-    Public ReadOnly Property AttributeDetails() As IItemAttributeDetailView
+    Public ReadOnly Property AttributeDetails() As IItemAttributeDetailView Implements IItemAttribute.AttributeDetails
         Get
             Return Nothing
         End Get
     End Property
 
-    Public Function CreateAttributesChildDetailsRow() As IItemAttributeChildDetails
+    Public Function CreateAttributesChildDetailsRow() As IItemAttributeChildDetails Implements IItemAttribute.CreateAttributesChildDetailsRow
         Return Nothing
     End Function
 
-    Public ReadOnly Property AttributeChildDetails() As IItemAttributeChildDetailsView
+    Public ReadOnly Property AttributeChildDetails() As IItemAttributeChildDetailsView Implements IItemAttribute.AttributeChildDetails
         Get
             Return Nothing
         End Get
     End Property
 
-    Public Function CreateDefaultLedgerListRow() As IItemAttributeDefaultLedger
+    Public Function CreateDefaultLedgerListRow() As IItemAttributeDefaultLedger Implements IItemAttribute.CreateDefaultLedgerListRow
         Return Nothing
     End Function
 
-    Public ReadOnly Property DefaultLedgerList() As IItemAttributeDefaultLedgerView
+    Public ReadOnly Property DefaultLedgerList() As IItemAttributeDefaultLedgerView Implements IItemAttribute.DefaultLedgerList
         Get
             Return Nothing
         End Get
     End Property
 
-    Public Function CreateTraderExciseDetailsRow() As IItemAttributeTraderExciseDetail
+    Public Function CreateTraderExciseDetailsRow() As IItemAttributeTraderExciseDetail Implements IItemAttribute.CreateTraderExciseDetailsRow
         Return Nothing
     End Function
 
-    Public ReadOnly Property TraderExciseDetails() As IItemAttributeTraderExciseDetailView
+    Public ReadOnly Property TraderExciseDetails() As IItemAttributeTraderExciseDetailView Implements IItemAttribute.TraderExciseDetails
         Get
             Return Nothing
         End Get
     End Property
 
-    Public Function CreateExciseManufacturingDetail() As IItemAttributeExciseManufacturingDetail
+    Public Function CreateExciseManufacturingDetail() As IItemAttributeExciseManufacturingDetail Implements IItemAttribute.CreateExciseManufacturingDetail
         Return Nothing
     End Function
 
-    Public ReadOnly Property ExciseManufacturingDetails() As IItemAttributeExciseManufacturingDetailView
+    Public ReadOnly Property ExciseManufacturingDetails() As IItemAttributeExciseManufacturingDetailView Implements IItemAttribute.ExciseManufacturingDetails
         Get
             Return Nothing
         End Get
     End Property
 
-    Public Function CreateComponentListRow() As IItemAttributeComponentList
+    Public Function CreateComponentListRow() As IItemAttributeComponentList Implements IItemAttribute.CreateComponentListRow
         Return Nothing
     End Function
 
-    Public ReadOnly Property ComponentList() As IItemAttributeComponentListView
+    Public ReadOnly Property ComponentList() As IItemAttributeComponentListView Implements IItemAttribute.ComponentList
         Get
             Return Nothing
         End Get
     End Property
 
-    Public Function CreateAdditionalCostOfManufacture() As IItemAttributeAdditionalCostOfManufacture
+    Public Function CreateAdditionalCostOfManufacture() As IItemAttributeAdditionalCostOfManufacture Implements IItemAttribute.CreateAdditionalCostOfManufacture
         Return Nothing
     End Function
 
-    Public ReadOnly Property AdditionalCostOfManufacture() As IItemAttributeAdditionalCostOfManufactureView
+    Public ReadOnly Property AdditionalCostOfManufacture() As IItemAttributeAdditionalCostOfManufactureView Implements IItemAttribute.AdditionalCostOfManufacture
         Get
             Return Nothing
         End Get
     End Property
 
-    Public Function CreateSubstitute() As IItemAttributeSubstitute
+    Public Function CreateSubstitute() As IItemAttributeSubstitute Implements IItemAttribute.CreateSubstitute
         Return Nothing
     End Function
 
-    Public ReadOnly Property Substitute() As IItemAttributeSubstituteView
+    Public ReadOnly Property Substitute() As IItemAttributeSubstituteView Implements IItemAttribute.Substitute
         Get
             Return Nothing
         End Get
     End Property
 
-    Public Function CreateValueListRow() As IItemAttributeValueList
+    Public Function CreateValueListRow() As IItemAttributeValueList Implements IItemAttribute.CreateValueListRow
         Return Nothing
     End Function
 
-    Public ReadOnly Property ValueList() As IItemAttributeValueListView
+    Public ReadOnly Property ValueList() As IItemAttributeValueListView Implements IItemAttribute.ValueList
         Get
             Return Nothing
         End Get
@@ -856,7 +856,7 @@ Partial Public Class ItemAttribute
         Return False
     End Function
 
-    Public Function GetPossibleStockItemNames() As String()
+    Public Function GetPossibleStockItemNames() As String() Implements IItemAttribute.GetPossibleStockItemNames
         Return Nothing
     End Function
 

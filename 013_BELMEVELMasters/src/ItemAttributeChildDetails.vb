@@ -72,7 +72,7 @@ Public Class ItemAttributeChildDetails
     ''' <summary>
     ''' Property: AttributeID of Type Int32
     ''' </summary>
-    Public Property AttributeID() As Integer Implements IItemAttributeChildDetails.AttributeID
+    Public Property AttributeID() As Integer
         Get
         End Get
         Set(ByVal Value As Integer)

@@ -113,7 +113,7 @@ Imports BELMEVEL.Interfaces
     '''				Get/Set the value of ItemAttributeComponentList to database.
     ''' </summary>
     ''' <value></value>
-    Public Property Unit() As String Implements IItemAttributeComponentList.Unit
+    Public Property Unit() As String
         Get
 
 

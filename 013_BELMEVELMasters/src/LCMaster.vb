@@ -134,7 +134,7 @@ Public Class LCMaster
     ''' <summary>
     ''' The remote id is the base EntityIDText, used by GetByRemoteID lookups.
     ''' </summary>
-    Public ReadOnly Property RemoteID() As String Implements IAliasOwnerEntity.RemoteID
+    Public ReadOnly Property RemoteID() As String Implements IAliasOwnerEntity.RemoteID, ILCMaster.RemoteID
         Get
             Return Me.EntityIDText
         End Get
@@ -240,7 +240,7 @@ Public Class LCMaster
     ''' The clone gets the new name and is validated and saved. Me keeps its own name, and no
     ''' save is made through Me. If validation or saving throws, mLast is left as it was.
     ''' </summary>
-    Public Overloads Sub SaveAs(ByVal newName As String)
+    Public Overloads Sub SaveAs(ByVal newName As String) Implements ILCMaster.SaveAs
         Me.HasPermissionToSave()
         ' The clone is taken before any change, so the new name is applied to the copy only.
         Dim clone As LCMaster = CType(Me.Clone, LCMaster)
@@ -296,7 +296,7 @@ Public Class LCMaster
 
 #Region " Child Views "
 
-    Public ReadOnly Property [Alias]() As IAliasLCMasterView Implements IAliasOwnerEntity.[Alias]
+    Public ReadOnly Property [Alias]() As IAliasLCMasterView Implements IAliasOwnerEntity.[Alias], ILCMaster.Alias
         Get
             ' Each child view is filtered on "LCID=" plus this master's Key. All four child
             ' views share this filter. Each read calls CreateView again.
@@ -304,13 +304,13 @@ Public Class LCMaster
         End Get
     End Property
 
-    Public Function CreateAliasRow() As IAliasLCMaster Implements IAliasOwnerEntity.CreateAliasRow
+    Public Function CreateAliasRow() As IAliasLCMaster Implements IAliasOwnerEntity.CreateAliasRow, ILCMaster.CreateAliasRow
         ' Reads Alias, so a view is created first and the new row comes from that view.
         Return CType(Me.[Alias].GetNewEntity, IAliasLCMaster)
     End Function
 
 
-    Public ReadOnly Property CostingDetails() As ILCCostingDetailsView
+    Public ReadOnly Property CostingDetails() As ILCCostingDetailsView Implements ILCMaster.CostingDetails
         Get
             Return Me.CreateView("LCID=", Me.LCMasterID.ToString(), GetType(ILCCostingDetailsView))
         End Get
@@ -320,11 +320,11 @@ Public Class LCMaster
     ''' The new row comes from the CostingDetails view, so it is created under this master's
     ''' LCID filter.
     ''' </summary>
-    Public Function CreateCostingDetailsRow() As ILCCostingDetails
+    Public Function CreateCostingDetailsRow() As ILCCostingDetails Implements ILCMaster.CreateCostingDetailsRow
         Return CType(Me.CostingDetails.GetNewEntity, ILCCostingDetails)
     End Function
 
-    Public ReadOnly Property IndentInformation() As ILCIndentInformationView
+    Public ReadOnly Property IndentInformation() As ILCIndentInformationView Implements ILCMaster.IndentInformation
         Get
             Return Me.CreateView("LCID=", Me.LCMasterID.ToString(), GetType(ILCIndentInformationView))
         End Get
@@ -334,11 +334,11 @@ Public Class LCMaster
     ''' The new row comes from the IndentInformation view, so it is created under this master's
     ''' LCID filter.
     ''' </summary>
-    Public Function CreateIndentInformationRow() As ILCIndentInformation
+    Public Function CreateIndentInformationRow() As ILCIndentInformation Implements ILCMaster.CreateIndentInformationRow
         Return CType(Me.IndentInformation.GetNewEntity, ILCIndentInformation)
     End Function
 
-    Public ReadOnly Property MaterialReceivingDetails() As ILCMaterialReceivingDetailsView
+    Public ReadOnly Property MaterialReceivingDetails() As ILCMaterialReceivingDetailsView Implements ILCMaster.MaterialReceivingDetails
         Get
             Return Me.CreateView("LCID=", Me.LCMasterID.ToString(), GetType(ILCMaterialReceivingDetailsView))
         End Get
@@ -348,11 +348,11 @@ Public Class LCMaster
     ''' The new row comes from the MaterialReceivingDetails view, so it is created under this
     ''' master's LCID filter.
     ''' </summary>
-    Public Function CreateMaterialReceivingDetailsRow() As ILCMaterialReceivingDetails
+    Public Function CreateMaterialReceivingDetailsRow() As ILCMaterialReceivingDetails Implements ILCMaster.CreateMaterialReceivingDetailsRow
         Return CType(Me.MaterialReceivingDetails.GetNewEntity, ILCMaterialReceivingDetails)
     End Function
 
-    Public ReadOnly Property TransactionDetails() As ILCTransactionDetailsView
+    Public ReadOnly Property TransactionDetails() As ILCTransactionDetailsView Implements ILCMaster.TransactionDetails
         Get
             Return Me.CreateView("LCID=", Me.LCMasterID.ToString(), GetType(ILCTransactionDetailsView))
         End Get
@@ -362,7 +362,7 @@ Public Class LCMaster
     ''' The new row comes from the TransactionDetails view, so it is created under this master's
     ''' LCID filter.
     ''' </summary>
-    Public Function CreateTransactionDetailsRow() As ILCTransactionDetails
+    Public Function CreateTransactionDetailsRow() As ILCTransactionDetails Implements ILCMaster.CreateTransactionDetailsRow
         Return CType(Me.TransactionDetails.GetNewEntity, ILCTransactionDetails)
     End Function
 

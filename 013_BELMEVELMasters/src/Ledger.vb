@@ -48,7 +48,7 @@ Partial Public Class Ledger
     ''' <summary>
     ''' Has no setter, so this value can only be filled from inside the class.
     ''' </summary>
-    Public ReadOnly Property RemoteID() As String
+    Public ReadOnly Property RemoteID() As String Implements ILedger.RemoteID
         Get
         End Get
     End Property
@@ -108,7 +108,7 @@ Partial Public Class Ledger
     ''' Callers that hold only an ILedger see this as IsCredit. Renaming either side breaks the
     ''' Implements link at compile time.
     ''' </summary>
-    Public Property Credit() As Boolean Implements ILedger.IsCredit
+    Public Property Credit() As Boolean Implements  ILedger.Credit
         Get
 
         End Get
@@ -253,7 +253,7 @@ Partial Public Class Ledger
     ''' Auto-implemented with a hidden backing field, with no check or change tracking on set. That
     ''' field is serialized with the rest of the instance because the class is marked Serializable.
     ''' </summary>
-    Public Property ReservedName As String Implements ILedger.ReservedName
+    Public Property ReservedName As String
 
     Public Property LedgerPhone() As String Implements ILedger.LedgerPhone
         Get
@@ -649,7 +649,7 @@ Partial Public Class Ledger
         Set(ByVal value As Boolean)
         End Set
     End Property
-    Public Property ClosingBalance() As Decimal Implements ILedger.ClosingBalance
+    Public Property ClosingBalance() As Decimal
         Get
 
         End Get
@@ -668,7 +668,7 @@ Partial Public Class Ledger
         End Set
     End Property
 
-    Public Property TransactionDr() As Decimal Implements ILedger.TransactionDr
+    Public Property TransactionDr() As Decimal
         Get
 
         End Get
@@ -944,7 +944,7 @@ Partial Public Class Ledger
     ''' Read-only, so the image can only come from inside this class. Bitmap holds unmanaged
     ''' resources and is disposable.
     ''' </summary>
-    Public ReadOnly Property LedgerImage As Drawing.Bitmap Implements ILedger.LedgerImage
+    Public ReadOnly Property LedgerImage As Drawing.Bitmap
         Get
 
         End Get
@@ -961,7 +961,7 @@ Partial Public Class Ledger
 #End Region
 #Region "Methods"
     ' Method to save the record as saves as
-    Public Sub SaveAs(ByVal newName As String)
+    Public Sub SaveAs(ByVal newName As String) Implements ILedger.SaveAs
 
     End Sub
     Public Overrides Sub Save()

@@ -307,7 +307,7 @@ Public Class LedgerAddressDetail
     ''' <summary>
     ''' The Boolean result of InternalSaveAs is discarded.
     ''' </summary>
-    Public Sub SaveAs(ByVal ParentID As Integer, ByVal newName As String)
+    Public Sub SaveAs(ByVal ParentID As Integer, ByVal newName As String) Implements ILedgerAddressDetail.SaveAs
         InternalSaveAs(ParentID, newName)
     End Sub
 

@@ -165,7 +165,7 @@ Public Class LedgerBillWiseAllocation
 #End Region
 
 #Region "Private Member Functions"
-    Public Function Contains(ByVal name As String) As Boolean
+    Public Function Contains(ByVal name As String) As Boolean Implements ILedgerBillWiseAllocation.Contains
         Return Me.InternalContains(name)
     End Function
 

@@ -102,7 +102,7 @@ Public Class MachineDefinition
     ''' Read-only through ITPPBase, so callers cannot assign it. The view's GetByRemoteID is the
     ''' matching lookup by this value.
     ''' </summary>
-    Public ReadOnly Property RemoteID() As String Implements ITPPBase.RemoteID
+    Public ReadOnly Property RemoteID() As String Implements ITPPBase.RemoteID, IMachineDefinition.RemoteID
         Get
 
         End Get
@@ -378,7 +378,7 @@ Public Class MachineDefinition
     Public Overrides Sub Save()
 
     End Sub
-    Public Sub SaveAs(ByVal newName As String)
+    Public Sub SaveAs(ByVal newName As String) Implements IMachineDefinition.SaveAs
 
     End Sub
     Private Sub HasPermissionToSave()
@@ -464,7 +464,7 @@ Public Class MachineDefinitionView
     Protected Overrides Function GetEntityFromDataRow(ByVal row As System.Data.DataRow) As IBaseEntity
 
     End Function
-    Public Function GetXML() As String Implements IMachineDefinitionView.GetXML
+    Public Function GetXML() As String
 
     End Function
 

@@ -39,7 +39,7 @@ Public Class Manufacturer
         End Get
     End Property
 
-    Public ReadOnly Property RemoteID() As String Implements IBaseEntity.RemoteID
+    Public ReadOnly Property RemoteID() As String Implements IBaseEntity.RemoteID, IManufacturer.RemoteID
         Get
 
 
@@ -81,13 +81,13 @@ Public Class Manufacturer
 #Region " Public Methods "
 
 
-    Public Overrides Sub Delete() Implements IBaseEntity.Delete
+    Public Overrides Sub Delete()
         ' The permission check runs first. Because it is a Sub, it can refuse only by throwing,
         ' which stops the delete.
         HasPermissionToDelete()
     End Sub
 
-    Public Overrides Function IsValid() As Boolean Implements IBaseEntity.IsValid
+    Public Overrides Function IsValid() As Boolean
 
         Return InternalIsValid()
 
@@ -96,13 +96,13 @@ Public Class Manufacturer
     ''' <summary>
     ''' Save only calls InternalSave, whose Boolean result is not returned to the caller.
     ''' </summary>
-    Public Overrides Sub Save() Implements IBaseEntity.Save
+    Public Overrides Sub Save()
 
         InternalSave()
 
     End Sub
 
-    Public Sub SaveAs(ByVal newName As String)
+    Public Sub SaveAs(ByVal newName As String) Implements IManufacturer.SaveAs
 
 
     End Sub

@@ -38,7 +38,7 @@ Public Class ManufacturerView
     ''' This method has no Implements clause, so it implements no IManufacturerView member and is
     ''' reachable only through ManufacturerView.
     ''' </summary>
-    Public Function CreateManufacturer() As IManufacturer
+    Public Function CreateManufacturer() As IManufacturer Implements IManufacturerView.CreateManufacturer
 
         Return New Manufacturer(Me)
 

@@ -27,7 +27,7 @@ Imports TPPIAPI
 	''' Creates a new PriceLevel. DO NOT try to create instances from
 	''' the constructors.
 	''' </summary>
-	Public Function CreatePriceLevel() As IPriceLevel Implements IPriceLevelView.CreateEntity
+	Public Function CreatePriceLevel() As IPriceLevel Implements IPriceLevelView.CreatePriceLevel
 		Return CreateEntity()
 	End Function
 
@@ -52,7 +52,7 @@ Imports TPPIAPI
            Return New PriceLevel(Me, row)
        End Function
 
-	Public Function GetXML() As String Implements IPriceLevelView.GetXML
+	Public Function GetXML() As String
 		' Export goes through Common.PriceLevelView, a separate type from this view despite
 		' the shared name.
 		Dim view As PriceLevelView = New PriceLevelView

@@ -34,7 +34,7 @@ Public Class PriceList
 #Region " Public Properties "
 
 
-    Public ReadOnly Property RemoteID() As String Implements IBaseEntity.RemoteID
+    Public ReadOnly Property RemoteID() As String Implements IBaseEntity.RemoteID, IPriceList.RemoteID
         Get
 
 
@@ -96,7 +96,7 @@ Public Class PriceList
 #Region " Public Methods "
 
 
-    Public Overrides Function IsValid() As Boolean Implements IBaseEntity.IsValid
+    Public Overrides Function IsValid() As Boolean
 
 
         ' Validation lives in InternalIsValid, so the base override and the interface member share
@@ -105,13 +105,13 @@ Public Class PriceList
 
     End Function
 
-    Public Overrides Sub Delete() Implements IBaseEntity.Delete
+    Public Overrides Sub Delete()
 
 
 
     End Sub
 
-    Public Overrides Sub Save() Implements IBaseEntity.Save
+    Public Overrides Sub Save()
 
 
         InternalSave()
@@ -121,15 +121,15 @@ Public Class PriceList
     ''' <summary>
     ''' SaveAs is overloaded to take a new price level, a new date, or both.
     ''' </summary>
-    Public Sub SaveAs(ByVal newPriceLevel As IPriceLevel, ByVal newDate As Date)
+    Public Sub SaveAs(ByVal newPriceLevel As IPriceLevel, ByVal newDate As Date) Implements IPriceList.SaveAs
 
 
     End Sub
-    Public Sub SaveAs(ByVal newPriceLevel As IPriceLevel)
+    Public Sub SaveAs(ByVal newPriceLevel As IPriceLevel) Implements IPriceList.SaveAs
 
 
     End Sub
-    Public Sub SaveAs(ByVal newDate As Date)
+    Public Sub SaveAs(ByVal newDate As Date) Implements IPriceList.SaveAs
 
 
     End Sub

@@ -111,7 +111,7 @@ Public Class PriceListItem
     ''' This method implements IPriceListItem.CreateItemPriceDetail under a different public name.
     ''' Code holding the interface must call CreateItemPriceDetail.
     ''' </summary>
-    Public Function CreateItemPriceDetailsRow() As IItemPriceDetail Implements IPriceListItem.CreateItemPriceDetail
+    Public Function CreateItemPriceDetailsRow() As IItemPriceDetail Implements  IPriceListItem.CreateItemPriceDetailsRow
 
     End Function
 

@@ -25,7 +25,7 @@ Imports TPPIAPI
        ''' Creates a new PriceList. DO NOT try to create instances from
        ''' the constructors.
        ''' </summary>
-       Public Function CreatePriceList() As IPriceList Implements IPriceListView.CreateEntity
+       Public Function CreatePriceList() As IPriceList Implements  IPriceListView.CreatePriceList
            Return CreateEntity()
        End Function
 

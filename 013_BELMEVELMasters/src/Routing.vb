@@ -47,7 +47,7 @@ Public Class Routing
 
         End Set
     End Property
-    Public ReadOnly Property RemoteID() As String Implements ITPPBase.RemoteID
+    Public ReadOnly Property RemoteID() As String Implements ITPPBase.RemoteID, IRouting.RemoteID
         Get
 
         End Get
@@ -84,7 +84,7 @@ Public Class Routing
     End Function
     Public Overrides Sub Save()
     End Sub
-    Public Sub SaveAs(ByVal newName As String)
+    Public Sub SaveAs(ByVal newName As String) Implements IRouting.SaveAs
     End Sub
     Private Sub HasPermissionToSave()
     End Sub

@@ -26,7 +26,7 @@ Imports TPPIAPI
        ''' Creates a new SalesPerson. DO NOT try to create instances from
        ''' the constructors.
        ''' </summary>
-       Public Function CreateSalesPerson() As ISalesPerson Implements ISalesPersonView.CreateEntity
+       Public Function CreateSalesPerson() As ISalesPerson Implements  ISalesPersonView.CreateSalesPerson
            Return CreateEntity()
        End Function
 
@@ -46,7 +46,7 @@ Imports TPPIAPI
            Return New Salesperson(Me, row)
        End Function
 
-	Public Function GetXML() As String Implements ISalesPersonView.GetXML
+	Public Function GetXML() As String
 		' Export goes through Common.SalesPersonView, a different type from this view.
 		Dim view As SalesPersonView = New SalesPersonView
 		Return GetXML(view)

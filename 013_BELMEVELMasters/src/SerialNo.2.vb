@@ -102,7 +102,7 @@ End Class
 
 #Region "Public function"
 
-    Public Function Contains(ByVal ID As Integer) As Boolean
+    Public Function Contains(ByVal ID As Integer) As Boolean Implements ISerialNo.Contains
 
     End Function
 

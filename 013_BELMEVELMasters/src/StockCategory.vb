@@ -126,7 +126,7 @@ Public Class StockCategory
     ''' completed
     ''' </summary>
     ''' <value>True or False</value>
-    Public Property RefreshUnder() As Boolean Implements IStockCategory.RefreshUnder
+    Public Property RefreshUnder() As Boolean
         Get
             Return Me.m_refreshUnder
         End Get
@@ -145,7 +145,7 @@ Public Class StockCategory
     ''' Each item is comma separated.
     ''' </summary>
     ''' <value></value>
-    Public Property Childs() As String Implements IStockCategory.Childs
+    Public Property Childs() As String
         Get
             Return m_child
         End Get

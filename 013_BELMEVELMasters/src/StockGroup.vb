@@ -89,8 +89,8 @@ Imports belmevel.Inventory
 			ParentGroupID = CType(Value, StockGroup).LocalID
 		End Set
 	End Property
-       Public Property RefreshUnder() As Boolean Implements BELMEVEL.IStockGroup.RefreshUnder
-       Public Property Childs() As String Implements BELMEVEL.IStockGroup.Childs
+       Public Property RefreshUnder() As Boolean
+       Public Property Childs() As String
 
 	''' <summary>
 	''' Commit runs only after InternalSave finishes. Any exception rolls back and is rethrown
@@ -109,7 +109,7 @@ Imports belmevel.Inventory
            End Try
 	End Sub
 
-	Public Sub SaveAs(ByVal newName As String)
+	Public Sub SaveAs(ByVal newName As String) Implements IStockGroup.SaveAs
 		' LocalID does not change, so a stored group is renamed in place rather than copied.
 		StockGroupName = newName
            Save()
@@ -203,21 +203,21 @@ Imports belmevel.Inventory
        End Property
 #End Region
 #Region "FIELDS : ENUMS, NUMERIC, BOOLEAN"
-       Protected Property BaseUnits As IUnitOfMeasure Implements IStockGroup.BaseUnits
-       Protected Property AdditionalUnits As IUnitOfMeasure Implements IStockGroup.AdditionalUnits
-       Protected Property Conversion As Integer Implements IStockGroup.Conversion
+       Protected Property BaseUnits As IUnitOfMeasure
+       Protected Property AdditionalUnits As IUnitOfMeasure
+       Protected Property Conversion As Integer
 
-       Protected Property IgnorePhysicalDifference As Boolean Implements IStockGroup.IgnorePhysicalDifference
-       Protected Property IgnoreNegativeStock As Boolean Implements IStockGroup.IgnoreNegativeStock
-       Protected Property TreatSalesAsManufactured As Boolean Implements IStockGroup.TreatSalesAsManufactured
-       Protected Property TreatPurchasesAsConsumed As Boolean Implements IStockGroup.TreatPurchasesAsConsumed
-       Protected Property TreatRejectsAsScrap As Boolean Implements IStockGroup.TreatRejectsAsScrap
-       Protected Property AllowUseOfExpiredItems As Boolean Implements IStockGroup.AllowUseOfExpiredItems
-       Protected Property IsBatchWiseOn As Boolean Implements IStockGroup.IsBatchWiseOn
-       Protected Property HasMfgDate As Boolean Implements IStockGroup.HasMfgDate
-       Protected Property IsPerishableOn As Boolean Implements IStockGroup.IsPerishableOn
-       Protected Property CostingMethod As eStockItemCostingMethod Implements IStockGroup.CostingMethod
-       Protected Property Denominator As Integer Implements BELMEVEL.IStockGroup.Denominator
+       Protected Property IgnorePhysicalDifference As Boolean
+       Protected Property IgnoreNegativeStock As Boolean
+       Protected Property TreatSalesAsManufactured As Boolean
+       Protected Property TreatPurchasesAsConsumed As Boolean
+       Protected Property TreatRejectsAsScrap As Boolean
+       Protected Property AllowUseOfExpiredItems As Boolean
+       Protected Property IsBatchWiseOn As Boolean
+       Protected Property HasMfgDate As Boolean
+       Protected Property IsPerishableOn As Boolean
+       Protected Property CostingMethod As eStockItemCostingMethod
+       Protected Property Denominator As Integer
 #End Region
 #Region "IDisposable Implementation"
 	Protected Overrides Sub Dispose(ByVal disposing As Boolean)

@@ -44,7 +44,7 @@ Imports belmevel.BELMEVELDebug
 	End Function
 
 #Region "Overrides for XML"
-	Public Overloads Function GetXML() As String Implements IStockGroupView.GetXML
+	Public Overloads Function GetXML() As String
            Dim xml As String = MyBase.GetXml
 		Return xml
 	End Function

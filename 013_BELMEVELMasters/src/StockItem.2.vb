@@ -320,7 +320,7 @@ Public Class StockItemValueList
     ''' <value></value>
     ''' <returns></returns>
 
-    Public Property UnitType() As IUnitOfMeasure Implements IStockItemValueList.UnitType
+    Public Property UnitType() As IUnitOfMeasure
         Get
 
             ' The unit of measure is loaded on demand through the "UnitType" field, not read

@@ -738,7 +738,7 @@ Imports TPPIAPI
     ''' IStockItem. Code holding a BaseMasterEntity reference still gets the base member, not
     ''' mRefreshId.
     ''' </summary>
-    Public Shadows Property RefreshID() As eRefreshID Implements IStockItem.RefreshID
+    Public Shadows Property RefreshID() As eRefreshID
         Get
             Return mRefreshId
         End Get
@@ -752,7 +752,7 @@ Imports TPPIAPI
     ''' This flag is kept in a field, not in the view's row, so it is not part of the record's
     ''' column data.
     ''' </summary>
-    Public Property LoadedFromXML() As Boolean Implements IStockItem.LoadedFromXML
+    Public Property LoadedFromXML() As Boolean
         Get
             Return mParsedFromXML
         End Get
@@ -897,7 +897,7 @@ Imports TPPIAPI
         End Set
     End Property
 
-    Public Property MasterItemGUID() As String Implements IStockItem.MasterItemGUID
+    Public Property MasterItemGUID() As String
         Get
             Return CStr(MyBase.GetColumnValue(myView.colMasterItemGUID))
         End Get
@@ -939,7 +939,7 @@ Imports TPPIAPI
         End Set
     End Property
 
-    Public ReadOnly Property ItemImage() As Bitmap Implements IStockItem.ItemImage
+    Public ReadOnly Property ItemImage() As Bitmap
         Get
             ' This reads the row through View._row directly rather than GetColumnValue. Both
             ' DBNull and Nothing mean there is no image. Any other value must be a Byte array,
@@ -989,7 +989,7 @@ Imports TPPIAPI
     ''' Keywords is held only in a backing field. SetColumnValue is never called for it, so the
     ''' row has no copy.
     ''' </summary>
-    Public Property Keywords() As String Implements IStockItem.Keywords
+    Public Property Keywords() As String
 
     Public Property UnitForPrinting() As eUnitForPrinting Implements IStockItem.UnitForPrinting
         Get
@@ -1145,7 +1145,7 @@ Imports TPPIAPI
     ''' Saves the item as a new Item in the database with the name specified. 
     ''' </summary>
     ''' <param name="newName">the name of the new item</param>
-    Public Sub SaveAs(ByVal newName As String)
+    Public Sub SaveAs(ByVal newName As String) Implements IStockItem.SaveAs
 
     End Sub
 

@@ -399,8 +399,8 @@ Public Class StockItemAttribute
     ''' These four are auto-implemented, so unlike the hand-written properties they store and
     ''' return whatever is assigned.
     ''' </summary>
-    Public Property IsValidAllocation() As Boolean Implements Interfaces.IStockItemAttribute.IsValidAllocation
-    Public Property RefreshID() As eRefreshID Implements Interfaces.IStockItemAttribute.RefreshID
+    Public Property IsValidAllocation() As Boolean
+    Public Property RefreshID() As eRefreshID
 
     Public Property TrackSerialNumbers() As Boolean Implements IStockItemAttribute.TrackSerialNumbers
     Public Property HSNCode() As String Implements IStockItemAttribute.HSNCode
@@ -447,7 +447,7 @@ Public Class StockItemAttribute
     Public Overrides Sub Save()
         MyBase.Save(0)
     End Sub
-    Public Sub SaveAs(ByVal newName As String)
+    Public Sub SaveAs(ByVal newName As String) Implements IStockItemAttribute.SaveAs
         MyBase.SaveAs(newName)
     End Sub
 
@@ -484,7 +484,7 @@ Public Class StockItemAttribute
     ''' CreateExciseDetailsRow. A caller that adds the result to a detail view must guard
     ''' against Nothing.
     ''' </summary>
-    Public Function CreateAttributesDetailsRow() As IStockItemAttributeDetail
+    Public Function CreateAttributesDetailsRow() As IStockItemAttributeDetail Implements IStockItemAttribute.CreateAttributesDetailsRow
         Return Nothing
     End Function
 
@@ -511,7 +511,7 @@ Public Class StockItemAttribute
 #End Region
 
 #Region "Default Ledgers List"
-    Public Function CreateDefaultLedgerListRow() As IStockItemAttributeDefaultLedger
+    Public Function CreateDefaultLedgerListRow() As IStockItemAttributeDefaultLedger Implements IStockItemAttribute.CreateDefaultLedgerListRow
         Return Nothing
     End Function
     Public ReadOnly Property DefaultLedgerList() As IStockItemAttributeDefaultLedgerView Implements IStockItemAttribute.DefaultLedgerList
@@ -522,7 +522,7 @@ Public Class StockItemAttribute
 #End Region
 
 #Region "Excise Details"
-    Public Function CreateExciseDetailsRow() As IStockItemAttributeExciseDetail
+    Public Function CreateExciseDetailsRow() As IStockItemAttributeExciseDetail Implements IStockItemAttribute.CreateExciseDetailsRow
         Return Nothing
     End Function
     Public ReadOnly Property ExciseDetails() As IStockItemAttributeExciseDetailView Implements IStockItemAttribute.ExciseDetails
@@ -545,7 +545,7 @@ Public Class StockItemAttribute
     ''' <summary>
     ''' This returns False for every GUID and either SkipUsedItems value.
     ''' </summary>
-    Public Function DeleteItems(ByVal MasterItemGUID As String, ByVal SkipUsedItems As Boolean) As Boolean Implements IStockItemAttribute.DeleteItems
+    Public Function DeleteItems(ByVal MasterItemGUID As String, ByVal SkipUsedItems As Boolean) As Boolean
         Return False
     End Function
     ''' <summary>

@@ -119,7 +119,7 @@ End Class
     End Property
 
 #Region "Property : Attribute"
-    Public Property Attribute() As String Implements IStockItemAttributeDetail.Attribute
+    Public Property Attribute() As String
         Get
 
         End Get
@@ -130,7 +130,7 @@ End Class
 #End Region
 
 #Region "Property : Description"
-    Public Property Description() As String Implements IStockItemAttributeDetail.Description
+    Public Property Description() As String
         Get
 
         End Get
@@ -142,7 +142,7 @@ End Class
 #End Region
 
 #Region "Property : Name"
-    Public Property Name() As String Implements IStockItemAttributeDetail.Name
+    Public Property Name() As String
 
         Get
         End Get

@@ -140,7 +140,7 @@ End Class
 
 #Region "Public Functions"
 #Region "Function : Contains"
-    Public Function Contains(ByVal ID As Integer) As Boolean
+    Public Function Contains(ByVal ID As Integer) As Boolean Implements IStockItemAttributeExciseDetail.Contains
 
     End Function
 #End Region

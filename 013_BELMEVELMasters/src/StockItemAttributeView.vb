@@ -33,7 +33,7 @@ Imports UtilityLibrary
     ''' <summary>
     ''' Returns the interface type, so callers see only IStockItemAttribute members.
     ''' </summary>
-    Public Function CreateStockItemAttribute() As IStockItemAttribute
+    Public Function CreateStockItemAttribute() As IStockItemAttribute Implements IStockItemAttributeView.CreateStockItemAttribute
 
     End Function
 #End Region

@@ -62,7 +62,7 @@ Public Class StockItemExciseManufacturingDetail
 #End Region
 
 #Region "Interface Method"
-    Public Function Contains(ByVal ID As Integer) As Boolean
+    Public Function Contains(ByVal ID As Integer) As Boolean Implements IStockItemExciseManufacturingDetail.Contains
         Return True
     End Function
 

@@ -114,7 +114,7 @@ Imports belmevel.BELMEVELDebug
            OnSaved(deleting)
 	End Sub
 
-	Public Sub SaveAs(ByVal newName As String)
+	Public Sub SaveAs(ByVal newName As String) Implements ITypeOfItem.SaveAs
 		' LocalID does not change, so a stored type is renamed in place rather than copied.
 		Me.Name = newName
 		Me.Save()

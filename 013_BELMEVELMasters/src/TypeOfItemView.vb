@@ -40,7 +40,7 @@ Imports System.Xml
 	End Function
 
 #Region "Overrides for XML"
-	Public Overloads Function GetXML() As String Implements ITypeOfItemView.GetXML
+	Public Overloads Function GetXML() As String
            Dim xml As String = MyBase.GetXml
 		Return xml
 	End Function

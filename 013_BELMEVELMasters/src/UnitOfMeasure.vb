@@ -151,7 +151,7 @@ Imports belmevel.Accounting
                End If
            End Set
        End Property
-       Public Property RefreshID() As eRefreshID Implements BELMEVEL.IUnitOfMeasure.RefreshID
+       Public Property RefreshID() As eRefreshID
 
        Private Function InternalSave(Optional ByVal CanValidate As Boolean = True) As Boolean
            ' This check runs before any command, so a rejected symbol writes nothing. Passing
@@ -199,13 +199,13 @@ Imports belmevel.Accounting
            EndTransaction()
        End Sub
 
-       Public Sub SaveAs(ByVal newSymbol As String, ByVal newFormalName As String)
+       Public Sub SaveAs(ByVal newSymbol As String, ByVal newFormalName As String) Implements IUnitOfMeasure.SaveAs
            SymbolName = newSymbol
            FormalName = newFormalName
            Save()
        End Sub
 
-       Public Sub SaveAs(ByVal newConverion As Decimal)
+       Public Sub SaveAs(ByVal newConverion As Decimal) Implements IUnitOfMeasure.SaveAs
            ' Conversion is a Double, so the decimal is widened on assignment. This compiles only
            ' because this file does not set Option Strict.
            Conversion = New Decimal(UtilityMember.NumberSet.ToSystemDecimal(newConverion))
@@ -253,7 +253,7 @@ Imports belmevel.Accounting
        ''' Skips only the symbol check. Commit runs only on success, and a failure rolls back and
        ''' rethrows, so this never returns False.
        ''' </summary>
-       Public Function SaveWithoutValidating() As Boolean Implements IUnitOfMeasure.SaveWithoutValidating
+       Public Function SaveWithoutValidating() As Boolean
            BeginTransaction()
            Try
                InternalSave(False)

@@ -40,7 +40,7 @@ Imports belmevel.BELMEVELDebug
 	End Function
 
 #Region "Overrides for XML"
-	Public Overloads Function GetXML() As String Implements IUnitOfMeasureView.GetXML
+	Public Overloads Function GetXML() As String
            Dim xml As String = MyBase.GetXml
 		Return xml
 	End Function

@@ -72,7 +72,7 @@ Partial Public Class VoucherClassGroup : Inherits BaseChildEntity : Implements I
     ''' <param name="Include"></param>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Function Contains(ByVal Include As Boolean) As Boolean
+    Public Function Contains(ByVal Include As Boolean) As Boolean Implements IVoucherClassGroup.Contains
         ' Returns True when the stored Include flag equals the argument, so Contains(False) is
         ' True for an excluded group. Otherwise the default False is returned.
         Dim lInclude As Boolean
@@ -344,7 +344,7 @@ Partial Public Class VoucherClassLedger : Inherits BaseChildEntity : Implements 
     ''' <param name="LedgerID"></param>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Function Contains(ByVal LedgerID As Integer) As Boolean
+    Public Function Contains(ByVal LedgerID As Integer) As Boolean Implements IVoucherClassLedger.Contains
         ' Returns True only on an exact ledger id match. Any other id falls through to the default
         ' False.
         If LedgerID = mData(colBaseMetaData, View.LedgerID) Then

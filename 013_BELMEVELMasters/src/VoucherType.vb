@@ -298,7 +298,7 @@ Imports Extension
             mWidthOfNumber = Value
         End Set
     End Property
-    Public Property NumberOfCopies() As Integer
+    Public Property NumberOfCopies() As Integer Implements IVoucherType.NumberOfCopies
         Get
             Return Me.mNumberOfCopies
         End Get
@@ -481,7 +481,7 @@ Imports Extension
             Throw New BELMEVELException("SaveFailed")
         End If
     End Sub
-    Public Overloads Sub SaveAs(ByVal newName As String)
+    Public Overloads Sub SaveAs(ByVal newName As String) Implements IVoucherType.SaveAs
         SecurityHelper.DemandPermission(SecurityPermission.EnterPriseUseEntryAccess)
         Try
             ' MemberwiseClone is a shallow copy, so the clone shares mView and every other
@@ -780,7 +780,7 @@ End Class
     ''' This is an exact string match against this entry's own Name and then every entry in the
     ''' view's ChildView. The check is not limited to this entry's children.
     ''' </summary>
-    Public Overloads Function Contains(ByVal name As String) As Boolean
+    Public Overloads Function Contains(ByVal name As String) As Boolean Implements IAliasAccountGroup.Contains
 
         Dim I As Integer
         Dim Child As BELMEVEL.IAliasAccountGroup

@@ -67,13 +67,13 @@ Partial Public Class frmLCMaster
 
     End Sub
 
-    Public Sub CreateNew()
+    Public Sub CreateNew() Implements IDataEntry.CreateNew
 
     End Sub
     Private Sub CancelEntry() Implements IDataEntry.CancelEntry
 
     End Sub
-    Public Sub DeleteEntry()
+    Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
 
     End Sub
     Private Sub PrintDirect() Implements IDataEntry.PrintDirect
@@ -88,13 +88,13 @@ Partial Public Class frmLCMaster
     Private Function InternalSaveAs(ByVal newName As String) As Boolean
 
     End Function
-    Public Function Save() As Boolean
+    Public Function Save() As Boolean Implements IDataEntry.Save
 
     End Function
-    Public Function SaveAs() As Boolean
+    Public Function SaveAs() As Boolean Implements IDataEntry.SaveAs
 
     End Function
-    Public Sub SynchronizeData()
+    Public Sub SynchronizeData() Implements IDataEntry.SynchronizeData
 
     End Sub
 

@@ -212,7 +212,7 @@ Public Class frmMachineDefinition
 
     End Sub
 
-    Public Sub CreateNew()
+    Public Sub CreateNew() Implements IDataEntry.CreateNew
 
         ' A fresh domain object replaces the previous one, dropping any IDs the Validating
         ' handlers had copied into it.
@@ -390,7 +390,7 @@ Public Class frmMachineDefinition
         End With
     End Function
 
-    Public Function Save() As Boolean
+    Public Function Save() As Boolean Implements IDataEntry.Save
 
         Dim result As Boolean
 
@@ -418,7 +418,7 @@ Public Class frmMachineDefinition
 
     End Function
 
-    Public Function SaveAs() As Boolean
+    Public Function SaveAs() As Boolean Implements IDataEntry.SaveAs
 
     End Function
 
@@ -427,7 +427,7 @@ Public Class frmMachineDefinition
     Private Sub SynchronizeData() Implements IDataEntry.SynchronizeData
     End Sub
 
-    Public Sub DeleteEntry()
+    Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
 
     End Sub
 #End Region

@@ -286,7 +286,7 @@ Public Class frmSequence
         cmbUnderView.SynchronizeData()
     End Sub
 
-    Public Sub DeleteEntry()
+    Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
         Dim strMessage As String
 
         '****************************** Delete code bits ******************************

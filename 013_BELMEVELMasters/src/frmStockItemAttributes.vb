@@ -589,16 +589,16 @@ Partial Public Class frmStockItemAttributes
     End Function
 
     'Base CRUD
-    Public Function Save() As Boolean
+    Public Function Save() As Boolean Implements IDataEntry.Save
 
     End Function
-    Public Function SaveAs() As Boolean
+    Public Function SaveAs() As Boolean Implements IDataEntry.SaveAs
 
     End Function
-    Public Sub CreateNew()
+    Public Sub CreateNew() Implements IDataEntry.CreateNew
 
     End Sub
-    Public Sub DeleteEntry()
+    Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
 
     End Sub
 

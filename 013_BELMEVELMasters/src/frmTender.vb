@@ -60,7 +60,7 @@ Public Class frmTender
     ''' Declared Overloads, not Overrides, so a call through a MasterBaseNew reference never reaches
     ''' this version. The same applies to Save below.
     ''' </summary>
-    Public Overloads Sub CreateNew()
+    Public Overloads Sub CreateNew() Implements IDataEntry.CreateNew
     End Sub
 
     Private Function InternalSave() As Boolean
@@ -69,16 +69,16 @@ Public Class frmTender
     Private Function InternalSaveAs(ByVal newName As String) As Boolean
     End Function
 
-    Public Overloads Function Save() As Boolean
+    Public Overloads Function Save() As Boolean Implements IDataEntry.Save
     End Function
 
-    Public Function SaveAs() As Boolean
+    Public Function SaveAs() As Boolean Implements IDataEntry.SaveAs
     End Function
 
     Private Sub SynchronizeData() Implements IDataEntry.SynchronizeData
     End Sub
 
-    Public Sub DeleteEntry()
+    Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
     End Sub
 
     Protected Overrides Sub AfterMasterSave2(ByVal e As BELMEVEL.MasterSaveEventArgs)

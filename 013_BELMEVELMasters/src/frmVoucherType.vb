@@ -372,11 +372,11 @@ Public Class frmVoucherType
 
     End Sub
 
-    Public Sub CreateNew()
+    Public Sub CreateNew() Implements IDataEntry.CreateNew
 
     End Sub
 
-    Public Sub DeleteEntry()
+    Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
 
     End Sub
 
@@ -506,12 +506,12 @@ Public Class frmVoucherType
         InternalSaveAs = False
     End Function
 
-    Public Function Save() As Boolean
+    Public Function Save() As Boolean Implements IDataEntry.Save
         Save = False
         Save = InternalSave()
     End Function
 
-    Public Function SaveAs() As Boolean
+    Public Function SaveAs() As Boolean Implements IDataEntry.SaveAs
         SaveAs = False
         ' InputBox returns an empty string on Cancel, so Cancel and a blank answer both leave
         ' SaveAs False.

@@ -204,7 +204,7 @@ Partial Public Class frmWorkCenter
     Private Sub PrintPreview() Implements IDataEntry.PrintPreview
     End Sub
 
-    Public Sub CreateNew() Implements IView.CreateNew
+    Public Sub CreateNew() Implements IView.CreateNew, IDataEntry.CreateNew
 
     End Sub
 
