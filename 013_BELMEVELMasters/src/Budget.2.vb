@@ -371,7 +371,7 @@ End Class
 	End Function
 	Public Property Amount() As Decimal Implements BELMEVEL.IBudgetStockItem.Amount
 	Public Property IsTransaction() As Boolean Implements BELMEVEL.IBudgetStockItem.IsTransaction
-	Public ReadOnly Property BudgetPeriodID() As Integer Implements BELMEVEL.IBudgetTransactionHelper.BudgetPeriodID, IBudgetStockItem.BudgetPeriodID
+	Public ReadOnly Property BudgetPeriodID() As Integer Implements IBudgetStockItem.BudgetPeriodID
 		Get
 
 		End Get
@@ -495,12 +495,12 @@ End Class
         Return CType((CType(TPPIAPIManager.GetInstance, IManager).View(TABLE_COST_CENTRE_CLASSES, TABLE_COST_CENTRE_CLASSES_ALIAS)), ICostCentreClassView)
     End Function
 
-    Public ReadOnly Property RemoteID() As String Implements BELMEVEL.IRemotable.RemoteID, ICostCentreClass.RemoteID
+    Public ReadOnly Property RemoteID() As String Implements ICostCentreClass.RemoteID
         Get
         End Get
     End Property
 
-    Private Property AlterID() As Integer Implements BELMEVEL.IRemotable.AlterID
+    Private Property AlterID() As Integer
         Get
 
             ' The alter id is fetched on every read and keyed by the class name. A rename
@@ -544,7 +544,7 @@ End Class
     ''' 0 of the row and InternalChange needs both the old and the new name. The notification is in
     ''' Finally, so it fires even when the rename throws.
     ''' </summary>
-    Public Sub SaveAs(ByVal newName As String) Implements IMasterEntity.SaveAs, ICostCentreClass.SaveAs
+    Public Sub SaveAs(ByVal newName As String) Implements ICostCentreClass.SaveAs
 
         Dim orignalName As String = Me.CostCentreClassName
         Try

@@ -890,7 +890,7 @@ End Class
 
 #Region "Functions - Public "
 
-    Public Function GetXML() As String Implements ICRUDView.GetXML
+    Public Function GetXML() As String
 
         'Call the base method which does everything to serialise the table
         Return MyBase.GetXML()

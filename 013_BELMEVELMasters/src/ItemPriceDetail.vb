@@ -109,7 +109,7 @@ Public Class ItemPriceDetail
     ''' parentId is passed on as OwnerID, so the range is saved under the owner key the caller
     ''' supplies.
     ''' </summary>
-    Public Overrides Sub Save(ByVal parentId As Integer) Implements ITransactionalChildEntity.Save
+    Public Overrides Sub Save(ByVal parentId As Integer)
 
         InternalSave(parentId)
 
@@ -184,7 +184,7 @@ Public Class ItemPriceDetailView
 
 #Region " Public Methods "
 
-    Public Overrides Function GetByPrimaryKey(ByVal id As Integer) As IBaseEntity Implements ISqlView.GetByPrimaryKey
+    Public Overrides Function GetByPrimaryKey(ByVal id As Integer) As IBaseEntity
 
     End Function
 

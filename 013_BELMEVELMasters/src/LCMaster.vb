@@ -36,9 +36,9 @@ Public Class LCMaster
 
 #Region " Public properties "
 
-    Public Property RefreshID() As eRefreshID Implements ITPPMaster.RefreshID
+    Public Property RefreshID() As eRefreshID
 
-    Public Property ReservedName() As String Implements IAllocatable.ReservedName
+    Public Property ReservedName() As String
 
     Property LCName() As String Implements ILCMaster.LCName
         Get
@@ -134,7 +134,7 @@ Public Class LCMaster
     ''' <summary>
     ''' The remote id is the base EntityIDText, used by GetByRemoteID lookups.
     ''' </summary>
-    Public ReadOnly Property RemoteID() As String Implements IAliasOwnerEntity.RemoteID, ILCMaster.RemoteID
+    Public ReadOnly Property RemoteID() As String Implements ILCMaster.RemoteID
         Get
             Return Me.EntityIDText
         End Get
@@ -152,7 +152,7 @@ Public Class LCMaster
     ''' <summary>
     ''' Childs is stored in the base OwnerID, not in a field of this class.
     ''' </summary>
-    Public Property Childs() As String Implements ITransWatchMaster.Childs
+    Public Property Childs() As String
         Get
             Return MyBase.OwnerID
         End Get
@@ -296,7 +296,7 @@ Public Class LCMaster
 
 #Region " Child Views "
 
-    Public ReadOnly Property [Alias]() As IAliasLCMasterView Implements IAliasOwnerEntity.[Alias], ILCMaster.Alias
+    Public ReadOnly Property [Alias]() As IAliasLCMasterView Implements ILCMaster.Alias
         Get
             ' Each child view is filtered on "LCID=" plus this master's Key. All four child
             ' views share this filter. Each read calls CreateView again.
@@ -304,7 +304,7 @@ Public Class LCMaster
         End Get
     End Property
 
-    Public Function CreateAliasRow() As IAliasLCMaster Implements IAliasOwnerEntity.CreateAliasRow, ILCMaster.CreateAliasRow
+    Public Function CreateAliasRow() As IAliasLCMaster Implements ILCMaster.CreateAliasRow
         ' Reads Alias, so a view is created first and the new row comes from that view.
         Return CType(Me.[Alias].GetNewEntity, IAliasLCMaster)
     End Function

@@ -102,7 +102,7 @@ Public Class MachineDefinition
     ''' Read-only through ITPPBase, so callers cannot assign it. The view's GetByRemoteID is the
     ''' matching lookup by this value.
     ''' </summary>
-    Public ReadOnly Property RemoteID() As String Implements ITPPBase.RemoteID, IMachineDefinition.RemoteID
+    Public ReadOnly Property RemoteID() As String Implements IMachineDefinition.RemoteID
         Get
 
         End Get

@@ -43,18 +43,18 @@ Public Class ManufacturerView
         Return New Manufacturer(Me)
 
     End Function
-    Public Overrides Function GetByPrimaryKey(ByVal ID As Integer) As IBaseEntity Implements ISqlView.GetByPrimaryKey
+    Public Overrides Function GetByPrimaryKey(ByVal ID As Integer) As IBaseEntity
 
 
 
     End Function
-    Public Overrides Function GetByRemoteID(ByVal remoteID As String) As IBaseEntity Implements ISqlView.GetByRemoteID
+    Public Overrides Function GetByRemoteID(ByVal remoteID As String) As IBaseEntity
 
 
     End Function
 
 
-    Public Function GetXML() As String Implements ICacheableView.GetXML
+    Public Function GetXML() As String
 
         Return ""
 

@@ -62,7 +62,7 @@ Public Class PriceListItem
     ''' parentId is passed on as OwnerID, so the item is saved under the owner key the caller
     ''' supplies.
     ''' </summary>
-    Public Overrides Sub Save(ByVal parentId As Integer) Implements ITransactionalChildEntity.Save
+    Public Overrides Sub Save(ByVal parentId As Integer)
 
         InternalSave(parentId)
 

@@ -47,7 +47,7 @@ Public Class Routing
 
         End Set
     End Property
-    Public ReadOnly Property RemoteID() As String Implements ITPPBase.RemoteID, IRouting.RemoteID
+    Public ReadOnly Property RemoteID() As String Implements IRouting.RemoteID
         Get
 
         End Get

@@ -359,7 +359,7 @@ Partial Public Class frmReorderLevel
 
     End Function
 
-    Private Function GetDataTable(ByVal sc As Collections.Specialized.StringCollection) As DataTable
+    Private Function GetDataTable(ByVal sc As System.Collections.Specialized.StringCollection) As DataTable
 
         Dim dt As New DataTable
         dt.Columns.Add(New DataColumn("Col1", GetType(System.String)))
@@ -447,7 +447,7 @@ Partial Public Class frmReorderLevel
     Private dtRounding As DataTable
     Private IsAdvReOrder As Boolean
     Private IsAdvMinQty As Boolean
-    Private ht As Collections.Hashtable
+    Private ht As System.Collections.Hashtable
     Private dtID As DataTable
     Private dtFilledData As DataTable
 

@@ -204,7 +204,7 @@ Partial Public Class frmWorkCenter
     Private Sub PrintPreview() Implements IDataEntry.PrintPreview
     End Sub
 
-    Public Sub CreateNew() Implements IView.CreateNew, IDataEntry.CreateNew
+    Public Sub CreateNew() Implements IDataEntry.CreateNew
 
     End Sub
 
@@ -231,7 +231,7 @@ Partial Public Class frmWorkCenter
         End With
     End Sub
 
-    Public Function Save() As Boolean Implements IDataEntry.Save, IDeMasterView.Save
+    Public Function Save() As Boolean Implements IDataEntry.Save
     End Function
 
     Public Function SaveAs() As Boolean Implements IDataEntry.SaveAs
@@ -242,7 +242,7 @@ Partial Public Class frmWorkCenter
     Private Sub SynchronizeData() Implements IDataEntry.SynchronizeData
     End Sub
 
-    Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry, IDeMasterView.DeleteEntry
+    Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
     End Sub
 
     Public Function GetWindowID() As String Implements IWindowID.GetWindowID
