@@ -16,6 +16,13 @@ Public MustInherit Class BaseChildView : Inherits BaseView : Implements IBaseChi
 	''' Friend limits this to code in the same assembly, while Overridable lets each child view
 	''' report its own owner.
 	''' </summary>
+	''' <summary>The column of the child rows that holds the owner's ID.</summary>
+	Public Overridable ReadOnly Property OwnerEntityFieldName() As String Implements IBaseChildView.OwnerEntityFieldName
+		Get
+			Return ""
+		End Get
+	End Property
+
 	Friend Overridable ReadOnly Property OwnerEntity() As IBaseEntity Implements IBaseChildView.OwnerEntity
 		Get
 			Return Nothing

@@ -56,6 +56,30 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
 #End Region
 
 #Region "Property With Definition"
+    ''' <summary>The record's name; masters override it with their own name column.</summary>
+    Public Overridable Property Name() As String Implements IBaseEntity.Name
+        Get
+            Return CStr(GetColumnValue("Name", ""))
+        End Get
+        Set(ByVal Value As String)
+            SetColumnValue("Name", Value)
+        End Set
+    End Property
+
+    ''' <summary>The record as a master entity, or Nothing for a child record.</summary>
+    Public ReadOnly Property MasterInterface() As IBaseMasterEntity Implements IBaseEntity.MasterInterface
+        Get
+            Return TryCast(Me, IBaseMasterEntity)
+        End Get
+    End Property
+
+    ''' <summary>Identity of the record across companies; masters build their own.</summary>
+    Public Overridable ReadOnly Property RemoteID() As String Implements IBaseEntity.RemoteID
+        Get
+            Return CStr(GetColumnValue("RemoteID", ""))
+        End Get
+    End Property
+
     Public ReadOnly Property GUID() As String Implements IBaseEntity.GUID
         Get
             Return ""

@@ -69,7 +69,7 @@ Partial Class frmTestLedger
     Private WithEvents cmbCurrency As BELMEVEL.UI.Controls.AutoCompleteCombo
     Private WithEvents lblCurrency As System.Windows.Forms.Label
     Private WithEvents Frame_AliasGrid As System.Windows.Forms.Panel
-    Private WithEvents grdAlias As BELMEVEL.AliasGridView
+    Private WithEvents grdAlias As AliasGridView
     Private WithEvents lblAlias As System.Windows.Forms.Label
     Private WithEvents Frame_OpBalance As Landevel.UI.XpGroupBox2
     Private WithEvents cmbGroups As BELMEVEL.UI.Controls.AutoCompleteCombo

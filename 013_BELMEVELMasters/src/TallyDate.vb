@@ -1,0 +1,57 @@
+Namespace Global.BELMEVEL.UI.Controls
+    ''' <summary>
+    ''' Date entry box: the date is typed as dd/MM/yyyy text; Value gives and takes the date.
+    ''' IsValid tells whether the text is a date (ErrorMessage says why not).
+    ''' </summary>
+    Public Class TallyDate
+        Inherits TextBox
+
+        Protected Const DateFormat As String = "dd/MM/yyyy"
+
+        Public Sub New()
+            MaxLength = 10
+        End Sub
+
+        ''' <summary>The date typed; the text when set.</summary>
+        Public Overridable Property Value() As Date
+            Get
+                Dim d As Date
+                If Date.TryParseExact(Text, DateFormat, Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, d) Then Return d
+                If Date.TryParse(Text, d) Then Return d
+                Return Nothing
+            End Get
+            Set(ByVal value As Date)
+                Text = value.ToString(DateFormat, Globalization.CultureInfo.InvariantCulture)
+            End Set
+        End Property
+
+        ''' <summary>True when the text is a date.</summary>
+        Public Overridable ReadOnly Property IsValid() As Boolean
+            Get
+                Dim d As Date
+                Return Date.TryParseExact(Text, DateFormat, Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, d) OrElse Date.TryParse(Text, d)
+            End Get
+        End Property
+
+        Public ReadOnly Property ErrorMessage() As String
+            Get
+                If IsValid Then Return ""
+                Return "Invalid date"
+            End Get
+        End Property
+
+        Public Property EnforceValidation() As Boolean
+        Public Property OutOfRangeErrorMessage() As String
+        Public Property Border3DStyle() As Border3DStyle
+
+        ''' <summary>False makes the box read-only.</summary>
+        Public Property AllowEditing() As Boolean
+            Get
+                Return Not [ReadOnly]
+            End Get
+            Set(ByVal value As Boolean)
+                [ReadOnly] = Not value
+            End Set
+        End Property
+    End Class
+End Namespace

@@ -1,0 +1,13 @@
+// Stand-in for DevExpress.XtraBars.DefaultBarAndDockingController (DevExpress.XtraBars): the
+// application-wide look of bars; stored only.
+using System.ComponentModel;
+
+namespace DevExpress.XtraBars
+{
+    public class DefaultBarAndDockingController : Component
+    {
+        public DefaultBarAndDockingController() { }
+        public DefaultBarAndDockingController(IContainer container) : this() { container?.Add(this); }
+        public BarAndDockingController Controller { get; } = new BarAndDockingController();
+    }
+}

@@ -1,0 +1,22 @@
+// Stand-in for DevExpress.XtraTreeList.Nodes.TreeListNode (DevExpress.XtraTreeList): one node of
+// a TreeList, a TreeNode holding its data row.
+using System.Windows.Forms;
+
+namespace DevExpress.XtraTreeList.Nodes
+{
+    public class TreeListNode : TreeNode
+    {
+        public TreeListNode() { }
+        public TreeListNode(string text, object tag) : base(text) { Tag = tag; }
+
+        public TreeListNode ParentNode { get { return Parent as TreeListNode; } }
+
+        public CheckState CheckState
+        {
+            get { return Checked ? CheckState.Checked : CheckState.Unchecked; }
+            set { Checked = value != CheckState.Unchecked; }
+        }
+
+        public int StateImageIndex { get; set; } = -1;
+    }
+}

@@ -1,0 +1,15 @@
+// Stand-in for Syncfusion.Windows.Forms.Tools.AutoLabel (Syncfusion.Tools): a label that can
+// follow another control; here a Label, the following settings stored only.
+using System.Drawing;
+using System.Windows.Forms;
+
+namespace Syncfusion.Windows.Forms.Tools
+{
+    public class AutoLabel : Label
+    {
+        public bool Tracking { get; set; }
+        public bool ModifyFontStyleByCulture { get; set; }
+        public Size BeforeTouchSize { get; set; }
+        public Control LabeledControl { get; set; }
+    }
+}
