@@ -52,7 +52,7 @@ Public MustInherit Class BaseChildEntity : Inherits BaseEntity : Implements IBas
        ''' Declared Overridable and bound to IBaseEntity.GetXML, so a call made through the
        ''' interface reaches the subclass override.
        ''' </summary>
-       Public Overridable Function GetXML() As String Implements IBaseEntity.GetXML, IXML.GetXML
+       Public Overridable Function GetXML() As String Implements IXML.GetXML
            Return ""
        End Function
 

@@ -15,6 +15,9 @@ Public Class MasterBaseNew
     ''' among the common tasks.
     ''' </summary>
     Public Event CommonTasksItemClicked(ByVal Tag As String)
+    ''' <summary>Raised when the screen's controls are enabled for a new or opened record.</summary>
+    Public Event EnableControls()
+
     Private Const ModeCreate As String = "Create Mode"
     Private Const ModeEdit As String = "Display / Edit Mode"
     Dim bIsAddMode As Boolean
@@ -185,6 +188,14 @@ Public Class MasterBaseNew
     ''' These Overridable hooks let each derived master supply its own user-defined field,
     ''' refresh and search behaviour.
     ''' </summary>
+    ''' <summary>Lets a screen refuse to close (e.Cancel) before the base screen closes.</summary>
+    Protected Overridable Sub FormIsClosing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    End Sub
+
+    ''' <summary>Refreshes the screen's lists from the company data; screens add their own.</summary>
+    Public Overridable Sub SynchronizeData()
+    End Sub
+
     Protected Overridable Sub UDFCreation()
 
     End Sub

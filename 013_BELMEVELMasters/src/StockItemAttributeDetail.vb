@@ -119,12 +119,23 @@ End Class
     End Property
 
 #Region "Property : Attribute"
-    Public Property Attribute() As String
+    Public Property Attribute() As IAttributes Implements IStockItemAttributeDetail.Attribute
         Get
-
+            Dim id As Object = GetColumnValue("AttributeID", Nothing)
+            If id Is Nothing Then Return Nothing
+            Return CType(New AttributesView().GetByPrimaryKey(CInt(id)), IAttributes)
         End Get
-        Set(ByVal value As String)
+        Set(ByVal value As IAttributes)
+            SetColumnValue("AttributeID", If(value Is Nothing, Nothing, CObj(value.PrimaryKey)))
+        End Set
+    End Property
 
+    Public Property CategoryID() As Integer Implements IStockItemAttributeDetail.CategoryID
+        Get
+            Return CInt(GetColumnValue("CategoryID", 0))
+        End Get
+        Set(ByVal value As Integer)
+            SetColumnValue("CategoryID", value)
         End Set
     End Property
 #End Region

@@ -1,29 +1,6 @@
 Imports TP.Common
 Imports BELMEVEL.Data
 ''' <summary>
-''' Contract for one dated price list of a stock item: the price level it belongs to, the period it
-''' applies to, and its quantity slabs reached through StockItemPriceListDetail.
-''' </summary>
-Public Interface IStockItemPriceList
-    Inherits IBaseChildEntity
-#Region " IStockItemPriceList Properties and functions "
-    ReadOnly Property View() As IStockItemPriceListView
-    Property PriceLevel() As IPriceLevel
-    ''' <summary>
-    ''' Date and time of day are held in separate DateTime properties for both ends of the period.
-    ''' Code that compares periods has to combine each pair itself.
-    ''' </summary>
-    Property ApplicableFrom() As DateTime
-    Property ApplicableFromTime() As DateTime
-    Property ApplicableTo() As DateTime
-    Property ApplicableToTime() As DateTime
-    Property Days() As Int32
-    Property Scheme() As String
-    ReadOnly Property StockItemPriceListDetail() As IStockItemPriceListDetailView
-    Function CreatePriceListDetailsRow() As IStockItemPriceListDetail
-#End Region
-End Interface
-''' <summary>
 ''' One price list row of a stock item. Its quantity slabs are StockItemPriceListDetail records
 ''' reached through the Context.
 ''' </summary>

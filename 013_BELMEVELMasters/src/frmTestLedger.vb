@@ -229,7 +229,7 @@ Partial Public Class frmTestLedger
         Return SaveImplementation()
     End Function
 
-    Public Shadows Sub SynchronizeData()
+    Public Shadows Sub SynchronizeData() Implements IDataEntry.SynchronizeData
         MyBase.SynchronizeData()
 
     End Sub

@@ -37,6 +37,7 @@ namespace Syncfusion.Windows.Forms.Grid
         public event EventHandler<GridCellClickEventArgs> CheckBoxClick;
         public event EventHandler<GridRowColIndexChangedEventArgs> LeftColChanged;
         public event EventHandler<GridRowColIndexChangedEventArgs> TopRowChanged;
+        public event EventHandler<GridRowColIndexChangedEventArgs> TopRowIndexChanged;
         public event EventHandler<GridDrawCellEventArgs> DrawCell;
         public event EventHandler<GridPrepareViewStyleInfoEventArgs> PrepareViewStyleInfo;
         public event EventHandler<GridSaveCellInfoEventArgs> SaveCellInfo;
@@ -139,7 +140,7 @@ namespace Syncfusion.Windows.Forms.Grid
             }
         }
 
-        protected virtual void OnTopRowChanged(GridRowColIndexChangedEventArgs e) { if (TopRowChanged != null) TopRowChanged(this, e); }
+        protected virtual void OnTopRowChanged(GridRowColIndexChangedEventArgs e) { if (TopRowChanged != null) TopRowChanged(this, e); TopRowIndexChanged?.Invoke(this, e); }
         protected virtual void OnLeftColChanged(GridRowColIndexChangedEventArgs e) { if (LeftColChanged != null) LeftColChanged(this, e); }
 
         private void SyncBars()

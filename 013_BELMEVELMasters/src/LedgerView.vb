@@ -1,0 +1,28 @@
+''' <summary>
+''' The Ledger records (Ledger table, key LedgerID); hands out new Ledger entities.
+''' </summary>
+<Serializable()> _
+Public Class LedgerView
+    Inherits BaseMasterView
+    Implements ILedgerView
+
+    Public Sub New(ByVal bLoadAllData As Boolean)
+        MyBase.New("Ledger", "LedgerID", bLoadAllData)
+    End Sub
+
+    Public Sub New()
+        MyBase.New("Ledger", "LedgerID")
+    End Sub
+
+    Public Sub New(ByVal sFilter As String)
+        MyBase.New("Ledger", "LedgerID", sFilter)
+    End Sub
+
+    Public Function CreateLedger() As ILedger Implements ILedgerView.CreateLedger
+        Return New Ledger(Me)
+    End Function
+
+    Protected Overrides Function GetEntityFromDataRow(ByVal row As DataRow) As IBaseEntity
+        Return New Ledger(Me, row)
+    End Function
+End Class
