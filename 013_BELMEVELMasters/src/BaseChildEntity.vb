@@ -8,14 +8,13 @@
 Public MustInherit Class BaseChildEntity : Inherits BaseEntity : Implements IBaseChildEntity
 	Protected Sub New(ByVal _view As BaseView, ByVal row As DataRow)
 		MyBase.New()
-		' Every call throws, so any subclass constructor that chains here fails at
-		' construction. Derived types must chain to New(_view) instead.
-		Throw New NotSupportedException("Using BaseChildEntity.New(_view, row) is Obsolete")
+		Bind(_view, row)
 	End Sub
 
 
 	Public Sub New(ByVal _view As BaseView)
 		MyBase.New()
+		Bind(_view, Nothing)
 	End Sub
 
 #Region "Properties"

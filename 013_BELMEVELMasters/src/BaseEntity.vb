@@ -15,6 +15,105 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
 #End Region
 
 #Region "Data Member"
+    ''' <summary>The view the record belongs to.</summary>
+    <NonSerialized()> Protected Friend m_view As BaseView
+    ''' <summary>The row that holds the record's columns.</summary>
+    <NonSerialized()> Protected Friend m_row As DataRow
+    Private mLoaded As Boolean
+    Private mEntityHasChanged As Boolean
+
+    ''' <summary>The view the record belongs to (same as m_view).</summary>
+    Protected Friend ReadOnly Property mView() As BaseView
+        Get
+            Return m_view
+        End Get
+    End Property
+
+    Public ReadOnly Property View() As IBaseView
+        Get
+            Return m_view
+        End Get
+    End Property
+
+    ''' <summary>The object that holds the record's working values: its view.</summary>
+    Protected ReadOnly Property Entity() As Object
+        Get
+            Return m_view
+        End Get
+    End Property
+
+    ''' <summary>The record's row (Nothing until a column is set or a row is loaded).</summary>
+    Public ReadOnly Property Row() As DataRow
+        Get
+            Return m_row
+        End Get
+    End Property
+
+    ''' <summary>True once a column value has been changed since loading or saving.</summary>
+    Public Property EntityHasChanged() As Boolean
+        Get
+            Return mEntityHasChanged
+        End Get
+        Set(ByVal value As Boolean)
+            mEntityHasChanged = value
+        End Set
+    End Property
+
+    ''' <summary>The thread the record is used on, for the exception log.</summary>
+    Protected ReadOnly Property ThreadId() As Integer
+        Get
+            Return Threading.Thread.CurrentThread.ManagedThreadId
+        End Get
+    End Property
+
+    Friend Sub MarkAsLoaded()
+        mLoaded = True
+        mEntityHasChanged = False
+    End Sub
+
+    Friend Sub SetView(ByVal view As BaseView)
+        m_view = view
+    End Sub
+
+    ''' <summary>Binds the record to its view and row (either may be Nothing).</summary>
+    Protected Sub Bind(ByVal view As BaseView, ByVal row As DataRow)
+        m_view = view
+        m_row = row
+    End Sub
+
+    ''' <summary>
+    ''' The value of a column of the record's row; defaultValue when there is no row, no such
+    ''' column or the value is NULL.
+    ''' </summary>
+    Protected Friend Function GetColumnValue(ByVal column As String, Optional ByVal defaultValue As Object = Nothing) As Object
+        If m_row Is Nothing OrElse column Is Nothing OrElse m_row.RowState = DataRowState.Deleted Then Return defaultValue
+        If Not m_row.Table.Columns.Contains(column) Then Return defaultValue
+        Dim value As Object = m_row(column)
+        If IsDBNull(value) Then Return defaultValue
+        Return value
+    End Function
+
+    ''' <summary>
+    ''' Sets a column of the record's row (a new row of the view when the record has none yet;
+    ''' a column the table lacks is added) and marks the record changed.
+    ''' </summary>
+    Protected Friend Sub SetColumnValue(ByVal column As String, ByVal value As Object)
+        If m_row Is Nothing Then
+            m_row = If(m_view IsNot Nothing, m_view.CreateRow(), New DataTable().NewRow())
+        End If
+        If Not m_row.Table.Columns.Contains(column) Then m_row.Table.Columns.Add(column, GetType(Object))
+        m_row(column) = If(value Is Nothing, DBNull.Value, value)
+        mEntityHasChanged = True
+    End Sub
+
+    Protected Function FieldValue(ByVal column As String) As Object
+        Return GetColumnValue(column)
+    End Function
+
+    Protected Sub SetFieldValue(ByVal column As String, ByVal value As Object)
+        SetColumnValue(column, value)
+    End Sub
+
 
 #End Region
 

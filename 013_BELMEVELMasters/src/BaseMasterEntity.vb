@@ -24,13 +24,13 @@ Public MustInherit Class BaseMasterEntity : Inherits BaseEntity : Implements IBa
 #Region "Constructors"
 Public Sub New(ByVal _view As BaseView, ByVal row As DataRow)
 MyBase.New()
-' Every call throws, so derived constructors have to chain to New(_view).
-Throw New NotSupportedException("Using BaseMaster.New(_view, row) is Obsolete")
+Bind(_view, row)
 
 End Sub
 
 Public Sub New(ByVal _view As BaseView)
 MyBase.New()
+Bind(_view, Nothing)
 
 End Sub
 

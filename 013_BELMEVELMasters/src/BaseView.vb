@@ -18,12 +18,15 @@ Public MustInherit Class BaseView
                    ByVal sPrimaryKeyFieldName As String, _
                    ByVal bLoadAllData As Boolean)
 
+        InitView(ownerEntity, sTableName, sPrimaryKeyFieldName, Nothing)
+        If bLoadAllData Then LoadView()
     End Sub 'New
 
     Public Sub New(ByVal ownerEntity As BaseEntity, _
                    ByVal sTableName As String, _
                    ByVal sPrimaryKeyFieldName As String)
 
+        InitView(ownerEntity, sTableName, sPrimaryKeyFieldName, Nothing)
 
     End Sub
 
@@ -33,23 +36,28 @@ Public MustInherit Class BaseView
                    ByVal sPrimaryKeyFieldName As String, _
                    ByVal sFilter As String)
 
+        InitView(ownerEntity, sTableName, sPrimaryKeyFieldName, sFilter)
     End Sub
 
     Public Sub New(ByVal sTableName As String, _
                    ByVal sPrimaryKeyFieldName As String, _
                    ByVal bLoadAllData As Boolean)
 
+        InitView(Nothing, sTableName, sPrimaryKeyFieldName, Nothing)
+        If bLoadAllData Then LoadView()
     End Sub
 
     Public Sub New(ByVal sTableName As String, _
                    ByVal sPrimaryKeyFieldName As String)
 
+        InitView(Nothing, sTableName, sPrimaryKeyFieldName, Nothing)
     End Sub
 
     Public Sub New(ByVal sTableName As String, _
                    ByVal sPrimaryKeyFieldName As String, _
                    ByVal sFilter As String)
 
+        InitView(Nothing, sTableName, sPrimaryKeyFieldName, sFilter)
     End Sub
 
 
@@ -76,12 +84,69 @@ Public MustInherit Class BaseView
     ''' Declared WithEvents, so assigning a new table through DataTable moves any Handles
     ''' m_dataTable handlers from the old table to the new one.
     ''' </summary>
+    <NonSerialized()> Private m_owner As BaseEntity
+    Private m_filter As String
+    Private ReadOnly m_childList As New ArrayList
+
+    Private Sub InitView(ByVal ownerEntity As BaseEntity, ByVal sTableName As String, ByVal sPrimaryKeyFieldName As String, ByVal sFilter As String)
+        m_owner = ownerEntity
+        TableName = sTableName
+        PrimaryKeyFieldName = sPrimaryKeyFieldName
+        m_filter = sFilter
+    End Sub
+
+    ''' <summary>The record that owns this view's rows (Nothing for a master view).</summary>
+    Public ReadOnly Property Owner() As BaseEntity
+        Get
+            Return m_owner
+        End Get
+    End Property
+
+    ''' <summary>A new record of the view, on a new row.</summary>
+    Protected Function BaseCreate() As IBaseEntity
+        Dim entity As IBaseEntity = GetEntityFromDataRow(CreateRow())
+        If entity IsNot Nothing Then ChildList.Add(entity)
+        Return entity
+    End Function
+
+    Protected Function BaseGetByPrimaryKey(ByVal id As Integer) As IBaseEntity
+        Return GetEntity(GetDataRowByPrimaryKey(id))
+    End Function
+
+    ''' <summary>The view's rows as XML (the DataSet form of the table).</summary>
+    Protected Function BaseGetXML() As String
+        Dim ds As New DataSet(TableName)
+        ds.Tables.Add(DataTable.Copy())
+        Return ds.GetXml()
+    End Function
+
+    ''' <summary>
+    ''' Writes a record's row to the company database (insert, update or delete as the row stands)
+    ''' and keeps it in this view.
+    ''' </summary>
+    Public Sub UpdateBaseView(ByVal entity As IBaseEntity)
+        Dim row As DataRow = CType(entity, BaseEntity).Row
+        If row Is Nothing Then Return
+        If row.RowState = DataRowState.Detached Then DataTable.Rows.Add(row)
+        Using cn As New SqlClient.SqlConnection(SqlClientConnectionString(GetDatabase()))
+            Using da As New SqlClient.SqlDataAdapter(GetSchemaQuery(), cn)
+                Using cb As New SqlClient.SqlCommandBuilder(da)
+                    cb.QuotePrefix = "[" : cb.QuoteSuffix = "]"
+                    da.Update(New DataRow() {row})
+                End Using
+            End Using
+        End Using
+        If Not ChildList.Contains(entity) Then ChildList.Add(entity)
+    End Sub
+
     Private WithEvents m_dataTable As DataTable
 
     '''<summary>Gets the data table that underlies the view.</summary>
     Protected Friend Overridable Property DataTable() As DataTable Implements IBaseView.DataTable
         Get
 
+            If m_dataTable Is Nothing Then LoadView()
+            Return m_dataTable
         End Get
         Set(ByVal Value As DataTable)
             m_dataTable = Value
@@ -91,6 +156,7 @@ Public MustInherit Class BaseView
     Public Overridable ReadOnly Property DataView() As DataView Implements IBaseView.DataView
         Get
 
+            Return DataTable.DefaultView
         End Get
     End Property
 
@@ -113,9 +179,11 @@ Public MustInherit Class BaseView
 
     Protected Friend Function CreateRow() As DataRow Implements IBaseView.CreateRow
 
+        Return DataTable.NewRow()
     End Function
 
     Protected Friend Sub AddRow(ByVal newRow As Data.DataRow) Implements IBaseView.AddRow
+        DataTable.Rows.Add(newRow)
     End Sub 'AddRow
 
 
@@ -141,11 +209,11 @@ Public MustInherit Class BaseView
             entity = Me.GetEntityFromDataRow(dr)
 
             ' Set the entity as loaded
-            entity.MarkAsLoaded()
+            CType(entity, BaseEntity).MarkAsLoaded()
 
             ' Now Add entity to child List
             Me.ChildList.Add(entity)
-            entity.SetView(Me)
+            CType(entity, BaseEntity).SetView(Me)
         End If
 
         ' Return Entity
@@ -190,6 +258,10 @@ Public MustInherit Class BaseView
 
     Private Function LookupInChildList(ByVal dr As Data.DataRow) As IBaseEntity
 
+        For Each entity As BaseEntity In ChildList
+            If entity.Row Is dr Then Return entity
+        Next
+        Return Nothing
     End Function
 
 
@@ -203,39 +275,52 @@ Public MustInherit Class BaseView
 
     Protected Friend Sub AcceptChanges() Implements IBaseView.AcceptChanges
 
+        If m_dataTable IsNot Nothing Then m_dataTable.AcceptChanges()
     End Sub 'AcceptChanges
 
     Protected Friend Sub RejectChanges() Implements IBaseView.RejectChanges
 
+        If m_dataTable IsNot Nothing Then m_dataTable.RejectChanges()
+        ClearChildList()
     End Sub
 
     Protected Friend Sub Clear() Implements IBaseView.Clear
     End Sub 'Clear
 
     Protected Friend Sub ClearChildList() Implements IBaseView.ClearChildList
+        If m_dataTable IsNot Nothing Then m_dataTable.Clear()
+        ClearChildList()
+        m_childList.Clear()
 
     End Sub 'ClearChildList
 
     Protected Sub LoadView() Implements IBaseView.LoadView
 
+        If String.IsNullOrEmpty(m_filter) Then LoadViewData() Else LoadViewFilteredData()
     End Sub
 
     Protected Overridable Function GetFileteredViewQuery() As String
 
+        Return GetViewQuery() & " WHERE " & m_filter
     End Function 'GetFileteredViewQuery
 
     Protected Overridable Function GetViewQuery() As String
 
+        Return "SELECT * FROM [" & TableName & "]"
     End Function
 
     Protected Overridable Function GetSchemaQuery() As String
 
+        Return "SELECT * FROM [" & TableName & "] WHERE 1 = 0"
 
     End Function
 
 
     Private Sub LoadViewFilteredData()
 
+        m_dataTable = GetDataTable(GetFileteredViewQuery())
+        IsLoaded = True
+        IsPartialyLoaded = True
     End Sub 'LoadViewFilteredData
 
 
@@ -243,6 +328,9 @@ Public MustInherit Class BaseView
     End Sub 'LoadViewDataSchema
 
     Private Sub LoadViewData()
+        m_dataTable = GetDataTable(GetSchemaQuery())
+        m_dataTable = GetDataTable(GetViewQuery())
+        IsLoaded = True
 
     End Sub
 
@@ -257,16 +345,23 @@ Public MustInherit Class BaseView
 
     Public Function GetDataRowByPrimaryKey(ByVal id As Object) As DataRow Implements IBaseView.GetDataRowByPrimaryKey
 
+        If id Is Nothing OrElse Not DataTable.Columns.Contains(PrimaryKeyFieldName) Then Return Nothing
+        For Each r As DataRow In DataTable.Rows
+            If r.RowState <> DataRowState.Deleted AndAlso Not IsDBNull(r(PrimaryKeyFieldName)) AndAlso CStr(r(PrimaryKeyFieldName)) = CStr(id) Then Return r
+        Next
+        Return Nothing
     End Function
 
     Public Overridable Function Contains(ByVal id As Object) As Boolean Implements IBaseView.Contains
 
+        Return GetDataRowByPrimaryKey(id) IsNot Nothing
     End Function
 
 
     Public Overridable ReadOnly Property Count() As Integer Implements IBaseView.Count
         Get
 
+            Return DataTable.Rows.Count
         End Get
     End Property
 
@@ -274,17 +369,20 @@ Public MustInherit Class BaseView
     Public ReadOnly Property ChildList() As ArrayList Implements IBaseView.ChildList
         Get
 
+            Return m_childList
         End Get
     End Property
 
 
     Public Function GetByPrimaryKey(Of T As IBaseEntity)(ByVal primaryKey As Integer) As T Implements IBaseView.GetByPrimaryKey
+        Return CType(CType(GetByPrimaryKey(primaryKey), Object), T)
     End Function
 
     Public MustOverride Function GetByPrimaryKey(ByVal primaryKey As Integer) As IBaseEntity Implements IBaseView.GetByPrimaryKey
 
     Friend ReadOnly Property ConnectionToken() As String Implements IBaseView.ConnectionToken
         Get
+            Return TableName
 
         End Get
     End Property

@@ -41,6 +41,11 @@ Public Module GeneralMaster
 #End Region
 
 #Region "General Master Function"
+    ''' <summary>Rows of a query on the company database.</summary>
+    Public Function GetDataTable(ByVal sql As String) As DataTable
+        Return New DBMisc().GetDataTableSQL(sql)
+    End Function
+
 
 #Region "QueryStringForQualifiedName"
     Public Function GetFullName(ByVal m_Name As String, ByVal AliasTable As String, ByVal MainTable As String, ByVal m_Field As String) As String
