@@ -64,6 +64,19 @@ Imports TPPIAPI
     End Property
 
 
+    ''' <summary>The stock item view, which names the item's columns.</summary>
+    Private ReadOnly Property myView() As StockItemView
+        Get
+            Return TryCast(m_view, StockItemView)
+        End Get
+    End Property
+
+    ''' <summary>The value, or defaultValue when it is Nothing or NULL.</summary>
+    Private Shared Function CheckDefaultValue(ByVal value As Object, ByVal defaultValue As Object) As Object
+        If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
+        Return value
+    End Function
+
 #Region "Properties of StockItems"
     Public Property AdditionalUnits() As Integer Implements IStockItem.AdditionalUnits
         Get
