@@ -1,9 +1,12 @@
 Namespace Global.VSMSG
-    ''' <summary>The icon a BELMEVELMessageBox shows.</summary>
+    ''' <summary>
+    ''' The icon a BELMEVELMessageBox shows.
+    ''' </summary>
     Public Enum jkMessageBoxIcon
-        None = 0
-        Question = 32
-        Warning = 48
-        Information = 64
+        None
+        Information
+        Question
+        Warning
+        [Error]
     End Enum
 End Namespace

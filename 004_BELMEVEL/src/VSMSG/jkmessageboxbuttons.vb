@@ -1,8 +1,11 @@
 Namespace Global.VSMSG
-    ''' <summary>The buttons a BELMEVELMessageBox shows.</summary>
+    ''' <summary>
+    ''' The buttons a BELMEVELMessageBox offers.
+    ''' </summary>
     Public Enum jkmessageboxbuttons
-        OK = 0
-        OKCancel = 1
-        YesNo = 4
+        OK
+        OKCancel
+        YesNo
+        YesNoCancel
     End Enum
 End Namespace
