@@ -44,11 +44,13 @@ namespace DevExpress.XtraGrid
         public GridLevelNode LevelTree { get; private set; }
         public List<RepositoryItem> RepositoryItems { get; } = new List<RepositoryItem>();
         public bool UseEmbeddedNavigator { get; set; }
-        public object EmbeddedNavigator { get; set; }
+        public Control EmbeddedNavigator { get; } = new Control();
         public DevExpress.LookAndFeel.UserLookAndFeel LookAndFeel { get; } = new DevExpress.LookAndFeel.UserLookAndFeel();
 
         public event ViewOperationEventHandler ViewRegistered;
 
+        public void BeginInit() { ((ISupportInitialize)this).BeginInit(); }
+        public void EndInit() { ((ISupportInitialize)this).EndInit(); }
         public void BeginUpdate() { updateCount++; SuspendLayout(); }
         public void EndUpdate() { if (updateCount > 0) updateCount--; ResumeLayout(); if (updateCount == 0 && mainView != null) mainView.SyncWithGrid(); }
         public void ForceInitialize() { if (mainView != null) mainView.SyncWithGrid(); }

@@ -25,6 +25,8 @@ namespace DevExpress.XtraGrid.Views.Grid
         public ColumnViewOptionsBehavior OptionsBehavior { get; } = new ColumnViewOptionsBehavior();
         public ColumnViewOptionsCustomization OptionsCustomization { get; } = new ColumnViewOptionsCustomization();
         public OptionsLayoutGrid OptionsLayout { get; } = new OptionsLayoutGrid();
+        public ColumnViewOptionsFind OptionsFind { get; } = new ColumnViewOptionsFind();
+        public ColumnViewOptionsFilter OptionsFilter { get; } = new ColumnViewOptionsFilter();
         public GridOptionsDetail OptionsDetail { get; } = new GridOptionsDetail();
         public GridOptionsNavigation OptionsNavigation { get; } = new GridOptionsNavigation();
         public GridOptionsSelection OptionsSelection { get; } = new GridOptionsSelection();
@@ -42,6 +44,8 @@ namespace DevExpress.XtraGrid.Views.Grid
         public event EventHandler EndGrouping;
         public event CustomColumnDisplayTextEventHandler CustomColumnDisplayText;
         public event CustomRowCellEditEventHandler CustomRowCellEdit;
+        public event CustomRowCellEditEventHandler CustomRowCellEditForEditing;
+        public event RowCellCustomDrawEventHandler CustomDrawCell;
         public event RowStyleEventHandler RowStyle;
         public event EventHandler<DevExpress.XtraEditors.Controls.BaseContainerValidateEditorEventArgs> ValidatingEditor;
         public event KeyEventHandler KeyUp;
@@ -76,7 +80,17 @@ namespace DevExpress.XtraGrid.Views.Grid
             };
             grid.CellBeginEdit += delegate (object s, DataGridViewCellCancelEventArgs e)
             {
-                if (grid.MainView == this && CustomRowCellEdit != null) CustomRowCellEdit(this, new CustomRowCellEditEventArgs { RowHandle = e.RowIndex });
+                if (grid.MainView != this) return;
+                GridColumn column = e.ColumnIndex < 0 ? null : ColumnOf(grid.Columns[e.ColumnIndex]);
+                if (CustomRowCellEdit != null) CustomRowCellEdit(this, new CustomRowCellEditEventArgs(e.RowIndex, column));
+                if (CustomRowCellEditForEditing != null) CustomRowCellEditForEditing(this, new CustomRowCellEditEventArgs(e.RowIndex, column));
+            };
+            grid.CellPainting += delegate (object s, DataGridViewCellPaintingEventArgs e)
+            {
+                if (grid.MainView != this || CustomDrawCell == null || e.RowIndex < 0 || e.ColumnIndex < 0) return;
+                RowCellCustomDrawEventArgs a = new RowCellCustomDrawEventArgs(e.RowIndex, ColumnOf(grid.Columns[e.ColumnIndex]), Convert.ToString(e.FormattedValue));
+                CustomDrawCell(this, a);
+                e.Handled = a.Handled;
             };
             grid.CellValidating += delegate (object s, DataGridViewCellValidatingEventArgs e)
             {
