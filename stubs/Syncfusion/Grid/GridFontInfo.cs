@@ -14,6 +14,7 @@ namespace Syncfusion.Windows.Forms.Grid
         internal GridFontInfo(GridStyleInfo style) { this.style = style; }
 
         public string Name { get { return name; } set { name = value; style.Changed(); } }
+        public string Facename { get { return Name; } set { Name = value; } }
         public float Size { get { return size; } set { size = value; style.Changed(); } }
         public bool Bold { get { return bold ?? false; } set { bold = value; style.Changed(); } }
         public bool Italic { get { return italic ?? false; } set { italic = value; style.Changed(); } }

@@ -12,5 +12,6 @@ namespace Syncfusion.Windows.Forms.Grid
         public bool AllowInsertCols { get; set; } = true;
         public bool AllowDeleteCols { get; set; } = true;
         public bool RangeSelection { get; set; } = true;
+        public bool SelectAllToPushTopLeftCorner { get; set; } = true;
     }
 }

@@ -7,5 +7,7 @@ namespace Syncfusion.Windows.Forms.Tools
     {
         public void BeginInit() { }
         public void EndInit() { }
+        public System.Drawing.Color BorderInnerColor { get; set; }
+        public bool LoadOnDemand { get; set; }
     }
 }
