@@ -10,6 +10,20 @@ Public Class BasePivotReport
     Protected ciQty As CultureInfo
     Protected ciPer As CultureInfo
 
+    ''' <summary>
+    ''' The date range of the report: _FromDate/_ToDate empty means no bound on that side,
+    ''' otherwise StartDate/EndDate are the bounds.
+    ''' </summary>
+    Protected _FromDate As String = ""
+    Protected _ToDate As String = ""
+    Protected StartDate As Date
+    Protected EndDate As Date
+
+    ''' <summary>
+    ''' The voucher type the sales reports read.
+    ''' </summary>
+    Protected mySalesVoucherType As String = "Invoice"
+
     Public Sub New()
 
     End Sub

@@ -806,4 +806,14 @@ Public Class GridDataProvider
 " from [Manufacturing Journal]"
 
     End Function
+    ''' <summary>
+    ''' The columns of a table of the company database (no rows); a column's Caption is its name.
+    ''' </summary>
+    Private Function GetStructure(ByVal tableName As String) As DataTable
+        Dim dt As New DataTable(tableName)
+        Using cn As New SqlClient.SqlConnection(Utility.GetConnectionString()), da As New SqlClient.SqlDataAdapter("SELECT * FROM [" & tableName.Replace("]", "]]") & "] WHERE 1 = 0", cn)
+            da.FillSchema(dt, SchemaType.Source)
+        End Using
+        Return dt
+    End Function
 End Class
