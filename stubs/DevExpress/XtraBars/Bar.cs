@@ -6,6 +6,11 @@ namespace DevExpress.XtraBars
 {
     public class Bar
     {
+        public BarDockControl StandaloneBarDockControl { get; set; }
+        public System.Drawing.Size FloatSize { get; set; }
+        public System.Drawing.Font Font { get; set; }
+        public bool IsMainMenu { get; set; }
+        public BarCanDockStyle CanDockStyle { get; set; } = BarCanDockStyle.All;
         private bool visible = true;
         private MenuStrip strip;
 

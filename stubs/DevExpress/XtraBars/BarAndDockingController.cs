@@ -6,6 +6,8 @@ namespace DevExpress.XtraBars
 {
     public class BarAndDockingController : Component, ISupportInitialize
     {
+        public BarPropertiesBar PropertiesBar { get; } = new BarPropertiesBar();
+        public DevExpress.LookAndFeel.UserLookAndFeel LookAndFeel { get; } = new DevExpress.LookAndFeel.UserLookAndFeel();
         public BarAndDockingController() { }
         public BarAndDockingController(IContainer container) { container?.Add(this); }
 

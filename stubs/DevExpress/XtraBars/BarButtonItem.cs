@@ -3,5 +3,8 @@ namespace DevExpress.XtraBars
 {
     public class BarButtonItem : BarItem
     {
+        public System.Drawing.Size Size { get; set; }
+        public BarButtonStyle ButtonStyle { get; set; }
+        public bool Down { get; set; }
     }
 }

@@ -7,6 +7,9 @@ namespace DevExpress.XtraBars
 {
     public abstract class BarItem : System.ComponentModel.Component
     {
+        public string Category { get; set; }
+        public string Description { get; set; }
+        public int LargeImageIndex { get; set; } = -1;
         private string caption = "";
         private bool enabled = true;
         private BarItemVisibility visibility = BarItemVisibility.Always;

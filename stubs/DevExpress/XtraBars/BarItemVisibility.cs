@@ -1,5 +1,5 @@
 // Stand-in for DevExpress.XtraBars.BarItemVisibility (DevExpress.XtraBars).
 namespace DevExpress.XtraBars
 {
-    public enum BarItemVisibility { Always = 0, Never = 1, OnlyInCustomizing = 2, OnlyInRuntime = 3 }
+    public enum BarItemVisibility { Always = 0, Never = 1, OnlyInCustomizing = 2, OnlyInRuntime = 3, OnlyInMenus = 4 }
 }

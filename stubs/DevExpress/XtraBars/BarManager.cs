@@ -10,6 +10,13 @@ namespace DevExpress.XtraBars
 {
     public class BarManager : Component, ISupportInitialize
     {
+        public Bar StatusBar { get; set; }
+        public System.Collections.Generic.List<BarManagerCategory> Categories { get; } = new System.Collections.Generic.List<BarManagerCategory>();
+        public bool AllowQuickCustomization { get; set; } = true;
+        public bool AllowCustomization { get; set; } = true;
+        public bool AllowMoveBarOnToolbar { get; set; } = true;
+        public BarToolbarsLocation ToolbarLocation { get; set; }
+        public object LargeImages { get; set; }
         private bool initializing;
         private object images;
 

@@ -6,6 +6,7 @@ namespace DevExpress.XtraBars
 {
     public class BarManagerAppearances
     {
+        public AppearanceObject ItemsFont { get; } = new AppearanceObject();
         public AppearanceObject DockedBar { get; } = new AppearanceObject();
     }
 }

@@ -4,6 +4,9 @@ namespace DevExpress.XtraBars
 {
     public class BarOptions
     {
+        public bool AllowCustomization { get; set; } = true;
+        public bool DisableCustomization { get; set; }
+        public bool AutoPopupMouseOver { get; set; }
         public bool AllowQuickCustomization { get; set; } = true;
         public bool DrawBorder { get; set; } = true;
         public bool DrawDragBorder { get; set; } = true;

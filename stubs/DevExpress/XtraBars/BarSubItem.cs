@@ -6,6 +6,7 @@ namespace DevExpress.XtraBars
 {
     public class BarSubItem : BarItem
     {
+        public System.Drawing.Size Size { get; set; }
         public BarSubItem() { LinksPersistInfo = new LinksInfo(null); }
 
         public LinksInfo LinksPersistInfo { get; private set; }

@@ -8,6 +8,7 @@ namespace DevExpress.XtraBars
 {
     public class RibbonGalleryBarItem : BarItem
     {
+        public System.Windows.Forms.Control Popup { get; } = new System.Windows.Forms.Control();
         public InRibbonGallery Gallery { get; } = new InRibbonGallery();
 
         public event GalleryItemClickEventHandler GalleryItemClick;

@@ -11,6 +11,10 @@ namespace DevExpress.XtraCharts
 {
     public class ChartControl : Control, ISupportInitialize
     {
+        public RectangularBorder BorderOptions { get; } = new RectangularBorder();
+        public ChartFooterOptions FooterOptions { get; } = new ChartFooterOptions();
+        public string PaletteName { get; set; }
+        public string IndicatorsPaletteName { get; set; }
         private static readonly Color[] colors = { Color.SteelBlue, Color.IndianRed, Color.OliveDrab, Color.Goldenrod, Color.MediumPurple, Color.Teal };
 
         public ChartControl()

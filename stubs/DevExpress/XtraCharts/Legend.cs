@@ -4,6 +4,9 @@ namespace DevExpress.XtraCharts
 {
     public class Legend
     {
+        public RectangularBorder Border { get; } = new RectangularBorder();
+        public System.Drawing.Font Font { get; set; }
+        public System.Drawing.Color TextColor { get; set; }
         public bool Visible { get; set; } = true;
         public LegendAlignmentHorizontal AlignmentHorizontal { get; set; } = LegendAlignmentHorizontal.RightOutside;
         public LegendAlignmentVertical AlignmentVertical { get; set; } = LegendAlignmentVertical.Top;

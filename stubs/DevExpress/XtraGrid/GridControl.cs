@@ -44,7 +44,7 @@ namespace DevExpress.XtraGrid
         public GridLevelNode LevelTree { get; private set; }
         public List<RepositoryItem> RepositoryItems { get; } = new List<RepositoryItem>();
         public bool UseEmbeddedNavigator { get; set; }
-        public Control EmbeddedNavigator { get; } = new Control();
+        public GridControlNavigator EmbeddedNavigator { get; } = new GridControlNavigator();
         public DevExpress.LookAndFeel.UserLookAndFeel LookAndFeel { get; } = new DevExpress.LookAndFeel.UserLookAndFeel();
 
         public event ViewOperationEventHandler ViewRegistered;

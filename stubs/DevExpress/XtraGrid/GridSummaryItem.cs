@@ -6,6 +6,7 @@ namespace DevExpress.XtraGrid
 {
     public class GridSummaryItem
     {
+        public DevExpress.XtraGrid.Columns.GridColumn ShowInGroupColumnFooter { get; set; }
         public SummaryItemType SummaryType { get; set; } = SummaryItemType.None;
         public string FieldName { get; set; }
         public string DisplayFormat { get; set; }

@@ -9,6 +9,7 @@ namespace DevExpress.XtraBars.Ribbon
 {
     public class BaseGallery
     {
+        public DevExpress.Utils.Locations ItemImageLocation { get; set; }
         public GalleryItemGroupCollection Groups { get; } = new GalleryItemGroupCollection();
         public int ColumnCount { get; set; }
         public int RowCount { get; set; }

@@ -8,6 +8,8 @@ namespace DevExpress.XtraBars.Ribbon
 {
     public class RibbonControl : TabControl, ISupportInitialize
     {
+        public List<RibbonPageCategory> Categories { get { return PageCategories; } }
+        public object ApplicationButtonDropDownControl { get; set; }
         public RibbonControl() { Dock = DockStyle.Top; Height = 94; }
 
         public BarButtonItem ExpandCollapseItem { get; } = new BarButtonItem();

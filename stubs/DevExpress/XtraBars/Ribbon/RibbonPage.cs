@@ -6,6 +6,7 @@ namespace DevExpress.XtraBars.Ribbon
 {
     public class RibbonPage : TabPage
     {
+        public int MergeOrder { get; set; }
         private readonly FlowLayoutPanel panel = new FlowLayoutPanel { Dock = DockStyle.Fill, WrapContents = false };
 
         public RibbonPage() { Controls.Add(panel); }

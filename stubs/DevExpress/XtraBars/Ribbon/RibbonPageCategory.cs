@@ -6,6 +6,8 @@ namespace DevExpress.XtraBars.Ribbon
 {
     public class RibbonPageCategory : System.ComponentModel.Component
     {
+        public RibbonPageCategory() { }
+        public RibbonPageCategory(string text, Color color) { Text = text; Color = color; }
         public string Name { get; set; }
         public string Text { get; set; }
         public Color Color { get; set; }

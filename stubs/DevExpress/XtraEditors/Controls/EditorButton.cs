@@ -7,6 +7,9 @@ namespace DevExpress.XtraEditors.Controls
 {
     public class EditorButton
     {
+        public EditorButton(ButtonPredefines kind, string caption, int width, bool enabled, bool visible, bool isLeft,
+            DevExpress.XtraEditors.ImageLocation imageLocation, Image image, KeyShortcut shortcut, SerializableAppearanceObject appearance)
+            : this(kind, caption, width, enabled, visible, isLeft, (ImageLocation)(int)imageLocation, image, shortcut) { }
         public EditorButton() { }
         public EditorButton(ButtonPredefines kind) { Kind = kind; }
         public EditorButton(ButtonPredefines kind, string caption, int width, bool enabled, bool visible, bool isLeft,

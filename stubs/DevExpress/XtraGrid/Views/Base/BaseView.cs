@@ -9,6 +9,7 @@ namespace DevExpress.XtraGrid.Views.Base
 {
     public class BaseView : Component, ISupportInitialize
     {
+        public GridControl Grid { get { return GridControl; } set { GridControl = value; } }
         private GridControl grid;
 
         public GridControl GridControl

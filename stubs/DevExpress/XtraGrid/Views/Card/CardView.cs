@@ -6,6 +6,7 @@ namespace DevExpress.XtraGrid.Views.Card
 {
     public class CardView : ColumnView
     {
+        public BaseView LevelTemplate { get; set; }
         public CardOptionsView OptionsView { get; } = new CardOptionsView();
         public ColumnViewOptionsBehavior OptionsBehavior { get; } = new ColumnViewOptionsBehavior();
         public ColumnViewOptionsCustomization OptionsCustomization { get; } = new ColumnViewOptionsCustomization();

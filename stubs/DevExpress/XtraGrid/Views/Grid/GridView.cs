@@ -31,7 +31,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         public GridOptionsNavigation OptionsNavigation { get; } = new GridOptionsNavigation();
         public GridOptionsSelection OptionsSelection { get; } = new GridOptionsSelection();
         public GridViewAppearances Appearance { get; } = new GridViewAppearances();
-        public List<GridSummaryItem> GroupSummary { get; } = new List<GridSummaryItem>();
+        public GridGroupSummaryItemCollection GroupSummary { get; } = new GridGroupSummaryItemCollection();
         public string GroupPanelText { get; set; }
         public ViewCaptionMode ViewCaptionMode { get; set; }
         public ScrollVisibility HorzScrollVisibility { get; set; }

@@ -1,0 +1,9 @@
+// Stand-in for the bar properties of DevExpress.XtraBars.BarAndDockingController
+// (DevExpress.XtraBars): the direction sub-menus open in; look-only, stored.
+namespace DevExpress.XtraBars
+{
+    public class BarPropertiesBar
+    {
+        public ExpandCollapseDirection ExpandingDirection { get; set; }
+    }
+}
