@@ -44,7 +44,7 @@ Module GeneralSmartList
         sSQL = "select  [Show] from [Window Details] where [Window ID] = 'Z00000'"
         ExecuteScalarSQL(sSQL, gTDSConnection)
         If CBool(ExecuteScalarSQL(sSQL, gTDSConnection)) = True Then
-            Dim frm As New frmAccessDenied
+            Dim frm As New UI.DlgAccessDenied
             frm.ShowDialog()
         Else
             ErrorBox("Access denied")
@@ -53,18 +53,18 @@ Module GeneralSmartList
 
     ''' <summary>
     ''' Builds a format string with one zero per decimal of the base currency. For example, Decimals
-    ''' 2 gives "0.00" and 0 gives "0". Single quotes in AppGstIn are doubled so the SQL literal
+    ''' 2 gives "0.00" and 0 gives "0". Single quotes in BaseCurrency are doubled so the SQL literal
     ''' stays intact.
     ''' </summary>
     Friend Function GetBaseCurrencyFormatString()
         'rounded off to Decimal of base currency
                 Dim Str As New StringBuilder
                 Str.Append("0")
-                If Val(ExecuteScalarSQL("Select Decimals from Currency where Symbol = '" & Replace(AppGstIn, "'", "''") & "'", gTDSConnection)) > 0 Then
+                If Val(ExecuteScalarSQL("Select Decimals from Currency where Symbol = '" & Replace(BaseCurrency, "'", "''") & "'", gTDSConnection)) > 0 Then
                     Str.Append(".")
                     Dim count As Integer = 0
                     While True
-                        If count >= Val(ExecuteScalarSQL("Select Decimals from Currency where Symbol = '" & Replace(AppGstIn, "'", "''") & "'", gTDSConnection)) Then
+                        If count >= Val(ExecuteScalarSQL("Select Decimals from Currency where Symbol = '" & Replace(BaseCurrency, "'", "''") & "'", gTDSConnection)) Then
                             Exit While
                         End If
                         Str.Append("0")

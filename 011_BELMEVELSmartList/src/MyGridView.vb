@@ -24,4 +24,11 @@ Public Class MyGridView
     End Sub
 
 
+    ''' <summary>
+    ''' Starts setting the footers of this view's columns.
+    ''' </summary>
+    Public Function BeginFooterEdit() As GridColumnFooterHelper
+        Return New GridColumnFooterHelper(Me)
+    End Function
+
 End Class

@@ -583,4 +583,11 @@ Partial Friend Class frmCustomize
 
     End Sub
 
+    ''' <summary>
+    ''' Starts the window's choices from the defaults when none were given.
+    ''' </summary>
+    Private Sub FillDisplayOptions()
+        DisplayOptions = New BarCodeLabelOptions
+    End Sub
+
 End Class

@@ -199,7 +199,7 @@ Public Class frmView
 
         Dim dt As DataTable = New DataTable
 
-        Dim da As OleDbDataAdapter
+        Dim da As SqlClient.SqlDataAdapter
 
         Dim strSQL As String
 
@@ -208,7 +208,7 @@ Public Class frmView
         ' the in-memory data set.
         strSQL = "Select * from [" & value.DataSet.Tables(0).TableName.Replace("]", "]]") & "]"
 
-        da = New OleDbDataAdapter(strSQL, CONNECTION_STRING)
+        da = New SqlClient.SqlDataAdapter(strSQL, Utility.GetConnectionString())
 
         ' Fill opens and closes the connection itself. Each call binds a new table.
         da.Fill(dt)

@@ -5,6 +5,7 @@ namespace Syncfusion.Windows.Forms.Tools
 {
     public class TreeViewAdv : TreeView, System.ComponentModel.ISupportInitialize
     {
+        public new TreeNodeAdv SelectedNode { get { return base.SelectedNode as TreeNodeAdv; } set { base.SelectedNode = value; } }
         public void BeginInit() { }
         public void EndInit() { }
         public System.Drawing.Color BorderInnerColor { get; set; }
