@@ -56,7 +56,7 @@ Public Class RestoreVouchers
             Common.GetDeletedVouchers.Select("ID=" & strId)(0).Delete()
         Next
 
-        Common.UT.ExecuteBK(sql)
+        UT.ExecuteBK(sql)
     End Sub
 
     Public Sub ClearAll() Implements IRestoreData.ClearAll
@@ -65,7 +65,7 @@ Public Class RestoreVouchers
         sql = "UPDATE TCHBU " &
             "SET Export = 0"
 
-        Common.UT.ExecuteBK(sql)
+        UT.ExecuteBK(sql)
         Common.GetDeletedVouchers.Clear()
     End Sub
 End Class
