@@ -1,31 +1,31 @@
 Namespace Global.BELMEVEL.Reports
     ''' <summary>
-    ''' The kind of a smart-list view (Default, Grid, Chart), and the smart lists that can be
-    ''' shown: each list add-in of this part is a view, named by its add-in title. A list saved
-    ''' with SaveSmartList is the one loadView returns for its name afterwards.
+    ''' The kind of a smart-list view (Default, the value of a new variable, Grid, Chart), and the
+    ''' smart lists that can be shown: each list add-in of this part is a view, named by its add-in
+    ''' title. A list saved with SaveSmartList is the one loadView returns for its name afterwards.
     ''' </summary>
-    Public NotInheritable Class SmartListViews
-        Public Shared ReadOnly [Default] As New SmartListViews("Default")
-        Public Shared ReadOnly Grid As New SmartListViews("Grid")
-        Public Shared ReadOnly Chart As New SmartListViews("Chart")
+    Public Structure SmartListViews
+        Public Shared ReadOnly [Default] As New SmartListViews(0)
+        Public Shared ReadOnly Grid As New SmartListViews(1)
+        Public Shared ReadOnly Chart As New SmartListViews(2)
 
         Private Shared ReadOnly saved As New Dictionary(Of String, ISmartListReport)(StringComparer.OrdinalIgnoreCase)
-        Private ReadOnly kind As String
+        Private ReadOnly kind As Integer
 
-        Private Sub New(ByVal kind As String)
+        Private Sub New(ByVal kind As Integer)
             Me.kind = kind
         End Sub
 
         Public Overrides Function ToString() As String
-            Return kind
+            Return {"Default", "Grid", "Chart"}(kind)
         End Function
 
         Public Shared Operator =(ByVal a As SmartListViews, ByVal b As SmartListViews) As Boolean
-            Return Object.ReferenceEquals(a, b)
+            Return a.kind = b.kind
         End Operator
 
         Public Shared Operator <>(ByVal a As SmartListViews, ByVal b As SmartListViews) As Boolean
-            Return Not Object.ReferenceEquals(a, b)
+            Return a.kind <> b.kind
         End Operator
 
         Private Shared Function ListTypes() As List(Of Type)
@@ -68,5 +68,5 @@ Namespace Global.BELMEVEL.Reports
             Dim a = ReportFactory.GetAddInAttribute(r.GetType).SmartList
             If a IsNot Nothing Then saved(a.Title) = r
         End Sub
-    End Class
+    End Structure
 End Namespace
