@@ -197,6 +197,7 @@ Partial Class frmContacts
         '
         Me.grd.Dock = System.Windows.Forms.DockStyle.Fill
         Me.grd.Location = New System.Drawing.Point(134, 179)
+        Me.grd.DataSource = Me.AddressBindingSource
         Me.grd.MainView = Me.GridViewPhoneList
         Me.grd.Name = "grd"
         Me.grd.Size = New System.Drawing.Size(427, 84)

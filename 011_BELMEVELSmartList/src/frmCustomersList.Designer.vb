@@ -16,7 +16,52 @@ Partial Class frmCustomersList
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        
+        Me.components = New System.ComponentModel.Container()
+        Me.ContactsDataSet = New BELMEVEL.SmartList.ContactsDataSet()
+        Me.AddressBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.AddressTableAdapter = New BELMEVEL.SmartList.ContactsDataSetTableAdapters.AddressTableAdapter()
+        Me.grdList = New DevExpress.XtraGrid.GridControl()
+        Me.GridView1 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        CType(Me.ContactsDataSet, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.AddressBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.grdList, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'AddressBindingSource
+        '
+        Me.AddressBindingSource.DataMember = "Address"
+        Me.AddressBindingSource.DataSource = Me.ContactsDataSet
+        '
+        'AddressTableAdapter
+        '
+        Me.AddressTableAdapter.ClearBeforeFill = True
+        '
+        'grdList
+        '
+        Me.grdList.DataSource = Me.AddressBindingSource
+        Me.grdList.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.grdList.MainView = Me.GridView1
+        Me.grdList.Name = "grdList"
+        Me.grdList.TabIndex = 0
+        '
+        'GridView1
+        '
+        Me.GridView1.GridControl = Me.grdList
+        Me.GridView1.Name = "GridView1"
+        Me.GridView1.OptionsBehavior.Editable = False
+        '
+        'frmCustomersList
+        '
+        Me.ClientSize = New System.Drawing.Size(640, 420)
+        Me.Controls.Add(Me.grdList)
+        Me.Name = "frmCustomersList"
+        Me.Text = "Customers"
+        CType(Me.ContactsDataSet, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.AddressBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.grdList, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
     End Sub
     Friend WithEvents DefaultLookAndFeel1 As DevExpress.LookAndFeel.DefaultLookAndFeel
     Friend WithEvents BarManager1 As DevExpress.XtraBars.BarManager

@@ -2,8 +2,10 @@
 // of a control; look-only, so only stored.
 namespace DevExpress.LookAndFeel
 {
-    public class UserLookAndFeel
+    public class UserLookAndFeel : System.ComponentModel.ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         public static UserLookAndFeel Default { get; } = new UserLookAndFeel();
         public bool UseWindowsXPTheme { get; set; }
         public bool UseDefaultLookAndFeel { get; set; } = true;

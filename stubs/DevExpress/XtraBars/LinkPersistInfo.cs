@@ -4,6 +4,7 @@ namespace DevExpress.XtraBars
 {
     public class LinkPersistInfo
     {
+        public LinkPersistInfo(BarItem item, string caption) : this(item, false) { Caption = caption; }
         public LinkPersistInfo(BarItem item, bool beginGroup, string caption) : this(item, beginGroup) { Caption = caption; }
         public string Caption { get; set; }
         public LinkPersistInfo(BarItem item) : this(item, false) { }

@@ -6,8 +6,10 @@ using DevExpress.XtraBars.Ribbon;
 
 namespace DevExpress.XtraBars
 {
-    public class RibbonGalleryBarItem : BarItem
+    public class RibbonGalleryBarItem : BarItem, System.ComponentModel.ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         public System.Windows.Forms.Control Popup { get; } = new System.Windows.Forms.Control();
         public InRibbonGallery Gallery { get; } = new InRibbonGallery();
 

@@ -6,8 +6,10 @@ using DevExpress.Utils;
 
 namespace DevExpress.XtraEditors
 {
-    public class GroupControl : System.Windows.Forms.GroupBox
+    public class GroupControl : System.Windows.Forms.GroupBox, System.ComponentModel.ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         private bool showCaption = true;
         private string caption = "";
 

@@ -6,8 +6,10 @@ using DevExpress.XtraEditors.Controls;
 
 namespace DevExpress.XtraEditors
 {
-    public class SplitterControl : System.Windows.Forms.Splitter
+    public class SplitterControl : System.Windows.Forms.Splitter, System.ComponentModel.ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         public SplitterControl()
         {
             LookAndFeel = new UserLookAndFeel();

@@ -13,6 +13,13 @@ namespace DevExpress.XtraGrid
 {
     public class GridControl : DataGridView
     {
+        /// <summary>A DataSet without DataMember shows its first table, as the grid of DevExpress does.</summary>
+        protected override void OnDataSourceChanged(EventArgs e)
+        {
+            System.Data.DataSet ds = DataSource as System.Data.DataSet;
+            if (ds != null && string.IsNullOrEmpty(DataMember) && ds.Tables.Count > 0) { DataMember = ds.Tables[0].TableName; return; }
+            base.OnDataSourceChanged(e);
+        }
         private BaseView mainView;
         private int updateCount;
 

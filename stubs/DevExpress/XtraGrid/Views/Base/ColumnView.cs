@@ -143,6 +143,7 @@ namespace DevExpress.XtraGrid.Views.Base
         {
             if (source is DataTable) return (DataTable)source;
             if (source is DataView) return ((DataView)source).Table;
+            if (source is BindingSource) return DataTableOf(((BindingSource)source).List);
             if (source is DataSet && ((DataSet)source).Tables.Count > 0)
             {
                 string member = GridControl.DataMember;

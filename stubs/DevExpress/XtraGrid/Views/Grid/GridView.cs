@@ -182,6 +182,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         {
             if (GridControl == null) return null;
             object s = GridControl.DataSource;
+            if (s is BindingSource) s = ((BindingSource)s).List;
             if (s is DataView) return (DataView)s;
             if (s is DataTable) return ((DataTable)s).DefaultView;
             if (s is DataSet && ((DataSet)s).Tables.Count > 0) return ((DataSet)s).Tables[string.IsNullOrEmpty(GridControl.DataMember) ? ((DataSet)s).Tables[0].TableName : GridControl.DataMember].DefaultView;
