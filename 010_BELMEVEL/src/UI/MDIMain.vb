@@ -312,6 +312,7 @@ Partial Public Class MDIMain
             MdiClient1.Location = New Point(0, 0)
             MdiClient1.BringToFront()
             MdiClient1.Left = 190
+            Me.Controls.OfType(Of MdiClient)().First().BringToFront()
 
             CheckWarnInfo()
             CheckConnection()
@@ -719,6 +720,7 @@ eh:
 
 
     Private Sub bbiShowHideToolbar_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiShowHideToolbar.ItemClick
+        MoneyToolbar.Visible = Not MoneyToolbar.Visible
     End Sub
 
     Private Sub beiSearch_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
