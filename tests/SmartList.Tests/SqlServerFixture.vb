@@ -9,7 +9,7 @@ Imports System.Data.SqlClient
 Public Class SqlServerFixture
     Implements IDisposable
 
-    Public Const Port As Integer = 14392
+    Public Const Port As Integer = 14411
     Public Const CompanyDatabase As String = "SLTest"
     Public ReadOnly DataFolder As String = Path.Combine(Path.GetTempPath(), "smartlist-tests-sql-" & Guid.NewGuid().ToString("N"))
 
