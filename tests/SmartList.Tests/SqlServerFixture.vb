@@ -1,6 +1,9 @@
 Imports System.IO
 Imports System.Data.SqlClient
 
+' The windows and the stand-ins' GDI+ calls are not safe to run side by side under Mono.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Starts the database stand-in (stubs/SqlServer/start.sh) on its own port with a fresh data
 ''' folder, points the program's server setting (TPP_SQL_SERVER) at it, creates the company
@@ -29,7 +32,11 @@ Public Class SqlServerFixture
             If p.ExitCode <> 0 Then Throw New InvalidOperationException("Database stand-in did not start: " & output)
         End Using
         Environment.SetEnvironmentVariable("TPP_SQL_SERVER", "127.0.0.1," & Port)
-        Execute("master", "CREATE DATABASE " & CompanyDatabase)
+        Try
+            Execute("master", "CREATE DATABASE " & CompanyDatabase)
+        Catch ex As SqlException When ex.Message.Contains("already exists")
+            ' A stand-in left running on this port keeps its database; the tests recreate their tables.
+        End Try
         BELMEVEL.UtilityGlobals.gCompany.Database = CompanyDatabase
     End Sub
 
@@ -48,7 +55,9 @@ Public Class SqlServerFixture
         Dim pidFile As String = Path.Combine(DataFolder, "SqlServer.pid")
         If File.Exists(pidFile) Then
             Try
-                Process.GetProcessById(CInt(File.ReadAllText(pidFile).Trim())).Kill()
+                Dim server = Process.GetProcessById(CInt(File.ReadAllText(pidFile).Trim()))
+                server.Kill()
+                server.WaitForExit(5000)
             Catch ex As ArgumentException
             End Try
         End If
