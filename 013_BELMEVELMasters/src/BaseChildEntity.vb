@@ -8,14 +8,13 @@
 Public MustInherit Class BaseChildEntity : Inherits BaseEntity : Implements IBaseChildEntity
 	Protected Sub New(ByVal _view As BaseView, ByVal row As DataRow)
 		MyBase.New()
-		' Every call throws, so any subclass constructor that chains here fails at
-		' construction. Derived types must chain to New(_view) instead.
-		Throw New NotSupportedException("Using BaseChildEntity.New(_view, row) is Obsolete")
+		Bind(_view, row)
 	End Sub
 
 
 	Public Sub New(ByVal _view As BaseView)
 		MyBase.New()
+		Bind(_view, Nothing)
 	End Sub
 
 #Region "Properties"
@@ -38,29 +37,29 @@ Public MustInherit Class BaseChildEntity : Inherits BaseEntity : Implements IBas
 #End Region
 
 #Region "Public methods"
-	Public Overridable Sub Save(ByVal parentId As Integer)
+	Public Overridable Sub Save(ByVal parentId As Integer) Implements IBaseChildEntity.Save
 	End Sub
 
-	Public Overridable Function IsValid() As Boolean
+	Public Overridable Function IsValid() As Boolean Implements IBaseChildEntity.IsValid
 		Return False
 	End Function
 
-       Public Overridable Sub Delete()
+       Public Overridable Sub Delete() Implements IBaseChildEntity.Delete
        End Sub
 
        ''' <summary>
        ''' Declared Overridable and bound to IBaseEntity.GetXML, so a call made through the
        ''' interface reaches the subclass override.
        ''' </summary>
-       Public Overridable Function GetXML() As String Implements IBaseEntity.GetXML
+       Public Overridable Function GetXML() As String Implements IXML.GetXML
            Return ""
        End Function
 
-       Public Overridable Function GetXElement() As System.Xml.Linq.XElement
+       Public Overridable Function GetXElement() As System.Xml.Linq.XElement Implements IXML.GetXElement
            Return Nothing
        End Function
 
-       Public Overridable Function LoadXML(ByVal doc As String) As Boolean
+       Public Overridable Function LoadXML(ByVal doc As String) As Boolean Implements IXML.LoadXML
            Return False
        End Function
 

@@ -1,7 +1,7 @@
 <Serializable()> _
  Partial Public Class Budget
     Inherits BaseMasterEntity
-    Implements BELMEVEL.Masters.IBudget
+    Implements BELMEVEL.IBudget
 
     Shared sm_TableName As String = "Budget"
 
@@ -154,7 +154,7 @@
         If InternalSave() = True Then MyBase.Save()
     End Sub
 
-    Public Sub SaveAs(ByVal newName As String)
+    Public Sub SaveAs(ByVal newName As String) Implements IBudget.SaveAs
         ' The base SaveAs runs first. The new name is set before Save so that the stored record
         ' carries it.
         MyBase.SaveAs()

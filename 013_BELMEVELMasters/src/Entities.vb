@@ -673,7 +673,7 @@ Public Class ItemAttributeValueList
         End Set
     End Property
 
-    Public Property UnitType() As IUnitOfMeasure Implements IItemAttributeValueList.UnitType
+    Public Property UnitType() As IUnitOfMeasure
         Get
         End Get
         Set(ByVal value As IUnitOfMeasure)
@@ -890,7 +890,7 @@ End Class
 
 #Region "Functions - Public "
 
-    Public Function GetXML() As String Implements ICRUDView.GetXML
+    Public Function GetXML() As String
 
         'Call the base method which does everything to serialise the table
         Return MyBase.GetXML()

@@ -38,23 +38,23 @@ Public Class ManufacturerView
     ''' This method has no Implements clause, so it implements no IManufacturerView member and is
     ''' reachable only through ManufacturerView.
     ''' </summary>
-    Public Function CreateManufacturer() As IManufacturer
+    Public Function CreateManufacturer() As IManufacturer Implements IManufacturerView.CreateManufacturer
 
         Return New Manufacturer(Me)
 
     End Function
-    Public Overrides Function GetByPrimaryKey(ByVal ID As Integer) As IBaseEntity Implements ISqlView.GetByPrimaryKey
+    Public Overrides Function GetByPrimaryKey(ByVal ID As Integer) As IBaseEntity
 
 
 
     End Function
-    Public Overrides Function GetByRemoteID(ByVal remoteID As String) As IBaseEntity Implements ISqlView.GetByRemoteID
+    Public Overrides Function GetByRemoteID(ByVal remoteID As String) As IBaseEntity
 
 
     End Function
 
 
-    Public Function GetXML() As String Implements ICacheableView.GetXML
+    Public Function GetXML() As String
 
         Return ""
 

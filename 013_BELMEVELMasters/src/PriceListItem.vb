@@ -62,7 +62,7 @@ Public Class PriceListItem
     ''' parentId is passed on as OwnerID, so the item is saved under the owner key the caller
     ''' supplies.
     ''' </summary>
-    Public Overrides Sub Save(ByVal parentId As Integer) Implements ITransactionalChildEntity.Save
+    Public Overrides Sub Save(ByVal parentId As Integer)
 
         InternalSave(parentId)
 
@@ -111,7 +111,7 @@ Public Class PriceListItem
     ''' This method implements IPriceListItem.CreateItemPriceDetail under a different public name.
     ''' Code holding the interface must call CreateItemPriceDetail.
     ''' </summary>
-    Public Function CreateItemPriceDetailsRow() As IItemPriceDetail Implements IPriceListItem.CreateItemPriceDetail
+    Public Function CreateItemPriceDetailsRow() As IItemPriceDetail Implements  IPriceListItem.CreateItemPriceDetailsRow
 
     End Function
 

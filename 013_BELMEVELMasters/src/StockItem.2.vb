@@ -320,7 +320,7 @@ Public Class StockItemValueList
     ''' <value></value>
     ''' <returns></returns>
 
-    Public Property UnitType() As IUnitOfMeasure Implements IStockItemValueList.UnitType
+    Public Property UnitType() As IUnitOfMeasure
         Get
 
             ' The unit of measure is loaded on demand through the "UnitType" field, not read
@@ -524,6 +524,64 @@ End Class
 Public Class StockItemView
     Inherits BaseMasterView
     Implements IStockItemView
+    ' Column (and child table) names of the stock item row that StockItem reads and writes.
+    Public Const TableStockItemTraderExciseDetails As String = "StockItemTraderExciseDetails"
+    Public Const colAllowCommission As String = "AllowCommission"
+    Public Const colBarCodeType As String = "BarCodeType"
+    Public Const colBin As String = "Bin"
+    Public Const colBrand As String = "Brand"
+    Public Const colCalcPriceKit As String = "CalcPriceKit"
+    Public Const colCommFixedAllowed As String = "CommFixedAllowed"
+    Public Const colCommMaxAllowed As String = "CommMaxAllowed"
+    Public Const colCommSaleAllowed As String = "CommSaleAllowed"
+    Public Const colExciseMfgAvgContentPerPkg As String = "ExciseMfgAvgContentPerPkg"
+    Public Const colExciseMfgChapterSubHeading As String = "ExciseMfgChapterSubHeading"
+    Public Const colExciseMfgIdentificationMark As String = "ExciseMfgIdentificationMark"
+    Public Const colExciseMfgItemName As String = "ExciseMfgItemName"
+    Public Const colExpiryDateFormat As String = "ExpiryDateFormat"
+    Public Const colGrossWeight As String = "GrossWeight"
+    Public Const colHSNCode As String = "HSNCode"
+    Public Const colHasSubstituteItem As String = "HasSubstituteItem"
+    Public Const colHasWarrantyPeriod As String = "HasWarrantyPeriod"
+    Public Const colHeight As String = "Height"
+    Public Const colIsCostCentresOn As String = "IsCostCentresOn"
+    Public Const colIsItemKit As String = "IsItemKit"
+    Public Const colIsNonReturnable As String = "IsNonReturnable"
+    Public Const colIsTraderExcise As String = "IsTraderExcise"
+    Public Const colItemImage As String = "ItemImage"
+    Public Const colLength As String = "Length"
+    Public Const colManufacturer As String = "Manufacturer"
+    Public Const colMasterItemGUID As String = "MasterItemGUID"
+    Public Const colMinOrdPeriodLength As String = "MinOrdPeriodLength"
+    Public Const colMinOrderAsHigher As String = "MinOrderAsHigher"
+    Public Const colMinOrderBase As String = "MinOrderBase"
+    Public Const colMinOrderPeriod As String = "MinOrderPeriod"
+    Public Const colMinOrderRoundLimit As String = "MinOrderRoundLimit"
+    Public Const colMinOrderRoundType As String = "MinOrderRoundType"
+    Public Const colModel As String = "Model"
+    Public Const colNetWeight As String = "NetWeight"
+    Public Const colNoDiscount As String = "NoDiscount"
+    Public Const colPrintItemKitDetailsSeparately As String = "PrintItemKitDetailsSeparately"
+    Public Const colReOrdPeriod As String = "ReOrdPeriod"
+    Public Const colReOrdPeriodLength As String = "ReOrdPeriodLength"
+    Public Const colReOrderAsHigher As String = "ReOrderAsHigher"
+    Public Const colReOrderBase As String = "ReOrderBase"
+    Public Const colReOrderRoundLimit As String = "ReOrderRoundLimit"
+    Public Const colReOrderRoundType As String = "ReOrderRoundType"
+    Public Const colShowImage As String = "ShowImage"
+    Public Const colSupplier As String = "Supplier"
+    Public Const colSupplierItemName As String = "SupplierItemName"
+    Public Const colTrackSerialNumbers As String = "TrackSerialNumbers"
+    Public Const colTypeOfItem As String = "TypeOfItem"
+    Public Const colUnit2 As String = "Unit2"
+    Public Const colUnit3 As String = "Unit3"
+    Public Const colUnitForHeight As String = "UnitForHeight"
+    Public Const colUnitForLength As String = "UnitForLength"
+    Public Const colUnitForPrinting As String = "UnitForPrinting"
+    Public Const colUnitForWidth As String = "UnitForWidth"
+    Public Const colUseForExciseManufacturing As String = "UseForExciseManufacturing"
+    Public Const colWidth As String = "Width"
+
 
 #Region "Constructor"
     Public Sub New(ByVal bLoadAllData As Boolean)

@@ -119,18 +119,29 @@ End Class
     End Property
 
 #Region "Property : Attribute"
-    Public Property Attribute() As String Implements IStockItemAttributeDetail.Attribute
+    Public Property Attribute() As IAttributes Implements IStockItemAttributeDetail.Attribute
         Get
-
+            Dim id As Object = GetColumnValue("AttributeID", Nothing)
+            If id Is Nothing Then Return Nothing
+            Return CType(New AttributesView().GetByPrimaryKey(CInt(id)), IAttributes)
         End Get
-        Set(ByVal value As String)
+        Set(ByVal value As IAttributes)
+            SetColumnValue("AttributeID", If(value Is Nothing, Nothing, CObj(value.PrimaryKey)))
+        End Set
+    End Property
 
+    Public Property CategoryID() As Integer Implements IStockItemAttributeDetail.CategoryID
+        Get
+            Return CInt(GetColumnValue("CategoryID", 0))
+        End Get
+        Set(ByVal value As Integer)
+            SetColumnValue("CategoryID", value)
         End Set
     End Property
 #End Region
 
 #Region "Property : Description"
-    Public Property Description() As String Implements IStockItemAttributeDetail.Description
+    Public Property Description() As String
         Get
 
         End Get
@@ -142,7 +153,7 @@ End Class
 #End Region
 
 #Region "Property : Name"
-    Public Property Name() As String Implements IStockItemAttributeDetail.Name
+    Public Property Name() As String
 
         Get
         End Get

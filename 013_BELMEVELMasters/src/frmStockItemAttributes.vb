@@ -197,7 +197,7 @@ Partial Public Class frmStockItemAttributes
     ''' Implements IMultiUserSecurity. It returns a BELMEVEL.MultiUserSecurity value that identifies this
     ''' form.
     ''' </summary>
-    Public Function GetMultiUserSecurityID() As BELMEVEL.MultiUserSecurity Implements BELMEVEL.Interfaces.IMultiUserSecurity.GetMultiUserSecurityID
+    Public Function GetMultiUserSecurityID() As BELMEVEL.MultiUserSecurity Implements BELMEVEL.IMultiUserSecurity.GetMultiUserSecurityID
     End Function
 #End Region
 
@@ -589,16 +589,16 @@ Partial Public Class frmStockItemAttributes
     End Function
 
     'Base CRUD
-    Public Function Save() As Boolean
+    Public Function Save() As Boolean Implements IDataEntry.Save
 
     End Function
-    Public Function SaveAs() As Boolean
+    Public Function SaveAs() As Boolean Implements IDataEntry.SaveAs
 
     End Function
-    Public Sub CreateNew()
+    Public Sub CreateNew() Implements IDataEntry.CreateNew
 
     End Sub
-    Public Sub DeleteEntry()
+    Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
 
     End Sub
 

@@ -69,7 +69,7 @@ Partial Class frmTestLedger
     Private WithEvents cmbCurrency As BELMEVEL.UI.Controls.AutoCompleteCombo
     Private WithEvents lblCurrency As System.Windows.Forms.Label
     Private WithEvents Frame_AliasGrid As System.Windows.Forms.Panel
-    Private WithEvents grdAlias As BELMEVEL.AliasGridView
+    Private WithEvents grdAlias As AliasGridView
     Private WithEvents lblAlias As System.Windows.Forms.Label
     Private WithEvents Frame_OpBalance As Landevel.UI.XpGroupBox2
     Private WithEvents cmbGroups As BELMEVEL.UI.Controls.AutoCompleteCombo
@@ -146,7 +146,7 @@ Partial Class frmTestLedger
     Friend WithEvents pnlTDSNatureOfPayment As System.Windows.Forms.Panel
     Friend WithEvents cboNatureofPayment As BELMEVEL.UI.Controls.AutoCompleteCombo
     Friend WithEvents chkIgnoreTDSExemptionLimit As Landevel.UI.XpCheckBox
-    Friend WithEvents tbTCS As BELMEVEL.MyTableLayoutPanel
+    Friend WithEvents tbTCS As BELMEVEL.UI.Controls.MyTableLayoutPanel
     Private WithEvents lblCommissionRate As System.Windows.Forms.Label
     Private WithEvents txtCommissionRate As Landevel.UI.XpTextBoxFilter
     Private WithEvents pnlDepreciation As Landevel.UI.XpGroupBox2
@@ -287,7 +287,7 @@ Partial Class frmTestLedger
         Me.pnlTDSNatureOfPayment = New System.Windows.Forms.Panel()
         Me.cboNatureofPayment = New BELMEVEL.UI.Controls.AutoCompleteCombo()
         Me.chkIgnoreTDSExemptionLimit = New Landevel.UI.XpCheckBox()
-        Me.tbTCS = New BELMEVEL.MyTableLayoutPanel()
+        Me.tbTCS = New BELMEVEL.UI.Controls.MyTableLayoutPanel()
         Me.lblCommissionRate = New System.Windows.Forms.Label()
         Me.txtCommissionRate = New Landevel.UI.XpTextBoxFilter()
         Me.pnlDepreciation = New Landevel.UI.XpGroupBox2()
