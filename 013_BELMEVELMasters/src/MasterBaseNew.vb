@@ -73,73 +73,73 @@ Public Class MasterBaseNew
 
     Protected Property AllowDelete() As Boolean
         Get
-
+            Return mAllowDelete
         End Get
         Set(ByVal Value As Boolean)
-
+            mAllowDelete = Value
         End Set
     End Property
 
     Public Property GroupID() As Integer
         Get
-
+            Return iGroupID
         End Get
         Set(ByVal Value As Integer)
-
+            iGroupID = Value
         End Set
     End Property
 
     Public Property ModeCA() As eSaveModeType
         Get
-
+            Return _ModeCA
         End Get
         Set(ByVal Value As eSaveModeType)
-
+            _ModeCA = Value
         End Set
     End Property
 
     Public Property IsAddMode() As Boolean
         Get
-
+            Return bIsAddMode
         End Get
         Set(ByVal Value As Boolean)
-
+            bIsAddMode = Value
         End Set
     End Property
 
     Public Property ShowCreateNew() As Boolean
         Get
-
+            Return mShowCreateNew
         End Get
         Set(ByVal Value As Boolean)
-
+            mShowCreateNew = Value
         End Set
     End Property
 
     Public Property ShowDelete() As Boolean
         Get
-
+            Return mShowDelete
         End Get
         Set(ByVal Value As Boolean)
-
+            mShowDelete = Value
         End Set
     End Property
 
     Public Property ShowItemSelectionCombo() As Boolean
         Get
-
+            Return mShowItemSelectionCombo
         End Get
         Set(ByVal Value As Boolean)
-
+            mShowItemSelectionCombo = Value
         End Set
     End Property
 
     Public Overrides Property Font() As System.Drawing.Font
         Get
-
+            Return MyBase.Font
         End Get
         Set(ByVal Value As System.Drawing.Font)
-
+            MyBase.Font = Value
         End Set
     End Property
     ''' <summary>
@@ -155,10 +155,37 @@ Public Class MasterBaseNew
 
     End Sub
 
+    ''' <summary>The screen as a data-entry screen (Nothing when it is not one).</summary>
+    Private ReadOnly Property DataEntry() As IDataEntry
+        Get
+            Return TryCast(Me, IDataEntry)
+        End Get
+    End Property
+
+    ''' <summary>When set, a successful save is reported through AfterMasterSave2.</summary>
+    Public Property NotifyMasterSave() As Boolean
+
+    ''' <summary>Puts the screen in create mode for a new record.</summary>
+    Public Overridable Sub CreateNew()
+        ModeCA = eSaveModeType.Create
+        IsAddMode = True
+        RaiseEvent EnableControls()
+    End Sub
+
+    ''' <summary>Drops the changes of the record being entered: the screen starts a new one.</summary>
+    Public Overridable Sub CancelEntry()
+        CreateNew()
+    End Sub
+
+    ''' <summary>After the record is deleted the screen starts a new one.</summary>
+    Public Overridable Sub DeleteEntry()
+        CreateNew()
+    End Sub
+
     '------------------------------------------------handle Save & Save as----------------------------------------------' 
 
     Private Sub _CreateNew()
-
+        If DataEntry IsNot Nothing Then DataEntry.CreateNew() Else CreateNew()
     End Sub
 
     Private Sub _AdVReorder()
@@ -166,28 +193,107 @@ Public Class MasterBaseNew
     End Sub
 
     Private Sub _Delete()
-
+        If DataEntry Is Nothing OrElse ModeCA <> eSaveModeType.Alter Then Return
+        If MessageBox.Show("Delete this record?", Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then Return
+        DataEntry.DeleteEntry()
+        _CreateNew()
     End Sub
 
     Private Sub _Cancel()
-
+        If DataEntry IsNot Nothing Then DataEntry.CancelEntry() Else CancelEntry()
     End Sub
 
     Protected Sub _Save()
-
+        If DataEntry Is Nothing OrElse Not DataEntry.Save() Then Return
+        Dim mode As eSaveModeType = ModeCA
+        ModeCA = eSaveModeType.Alter
+        IsAddMode = False
+        If NotifyMasterSave Then AfterMasterSave2(New MasterSaveEventArgs(Name, mode, LastSavedRecordID))
     End Sub
 
     Protected Sub _Save_As()
-
+        If DataEntry IsNot Nothing Then DataEntry.SaveAs()
     End Sub
 
     Private Sub _Close()
-
+        Close()
     End Sub
     ''' <summary>
     ''' These Overridable hooks let each derived master supply its own user-defined field,
     ''' refresh and search behaviour.
     ''' </summary>
+    Private ReadOnly mErrors As New ErrorProvider
+    Private mConWin As Masters.ConWin
+
+    ''' <summary>True while the screen fills its controls; the validation handlers then do nothing.</summary>
+    Protected Property Draw() As Boolean
+
+    ''' <summary>True once the screen's lists have been filled.</summary>
+    Protected Property IsCreated() As Boolean
+
+    ''' <summary>The company data helpers of the screen.</summary>
+    Protected ReadOnly Property ConWin() As Masters.ConWin
+        Get
+            If mConWin Is Nothing Then mConWin = New Masters.ConWin()
+            Return mConWin
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Refuses (e.Cancel) a text shorter than minLength (a required field when minLength is 1 or
+    ''' more) or longer than maxLength, marking the control with the reason.
+    ''' </summary>
+    Protected Sub ValidateString(ByVal ctl As Control, ByVal e As System.ComponentModel.CancelEventArgs, ByVal minLength As Integer, ByVal maxLength As Integer)
+        Dim length As Integer = Trim(ctl.Text).Length
+        If length < minLength Then
+            ShowRequiredFieldErrorBalloon(ctl)
+            e.Cancel = True
+        ElseIf length > maxLength Then
+            SetError(ctl, "At most " & maxLength & " characters are allowed")
+            e.Cancel = True
+        Else
+            ClearError(ctl)
+        End If
+    End Sub
+
+    ''' <summary>Refuses (e.Cancel) a text that is neither blank nor a date.</summary>
+    Protected Sub ValidateDate(ByVal ctl As Control, ByVal e As System.ComponentModel.CancelEventArgs)
+        If Trim(ctl.Text) <> "" AndAlso Not IsDate(ctl.Text) Then
+            ShowInvalidDateErrorBalloon(ctl)
+            e.Cancel = True
+        Else
+            ClearError(ctl)
+        End If
+    End Sub
+
+    Protected Sub ShowRequiredFieldErrorBalloon(ByVal ctl As Control)
+        SetError(ctl, "This field is required")
+    End Sub
+
+    Protected Sub ShowInvalidDateErrorBalloon(ByVal ctl As Control)
+        SetError(ctl, "Invalid date")
+    End Sub
+
+    Protected Sub ShowInvalidInputErrorBalloon(ByVal ctl As Control)
+        SetError(ctl, "Invalid input")
+    End Sub
+
+    ''' <summary>Shows a value in a grid cell (read-only when readOnlyCell).</summary>
+    Protected Sub ShowInGrid(ByVal grd As GridExtensions.DataEntryGrid, ByVal colIndex As Integer, ByVal rowIndex As Integer, ByVal value As Object, Optional ByVal format As String = Nothing, Optional ByVal readOnlyCell As Boolean = False)
+        grd(rowIndex, colIndex).CellValue = If(format Is Nothing OrElse Not IsNumeric(value), value, Microsoft.VisualBasic.Format(CDbl(value), format))
+        grd(rowIndex, colIndex).ReadOnly = readOnlyCell
+    End Sub
+
+    ''' <summary>Shows a message against a control.</summary>
+    Protected Sub ShowInGrid(ByVal ctl As Control, ByVal message As String)
+        SetError(ctl, message)
+    End Sub
+
+    ''' <summary>Adds an entry to the screen's common tasks (the entry's tag names the task).</summary>
+    Protected Sub AddToCommonTasks(ByVal text As String, ByVal tag As String, ByVal toolTip As String)
+        RaiseEvent InsertCommonTasks(New String() {text, tag, toolTip})
+    End Sub
+
     ''' <summary>Lets a screen refuse to close (e.Cancel) before the base screen closes.</summary>
     Protected Overridable Sub FormIsClosing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
     End Sub
@@ -223,8 +329,8 @@ Public Class MasterBaseNew
     ''' <summary>
     ''' Setting e.Cancel to True keeps the form open.
     ''' </summary>
-    Private Sub MasterBase_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
-
+    Private Sub MasterBase_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        FormIsClosing(sender, e)
     End Sub
     Private Sub pnlTitle_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
 
@@ -254,11 +360,11 @@ Public Class MasterBaseNew
     End Sub
 
     Protected Sub ClearError(ByVal ctl As Object)
-
+        mErrors.SetError(CType(ctl, Control), "")
     End Sub
 
     Protected Sub SetError(ByVal ctl As Object, ByVal msg As String)
-
+        mErrors.SetError(CType(ctl, Control), msg)
     End Sub
 
     Protected Overridable Sub AfterMasterSave2(ByVal e As MasterSaveEventArgs)
@@ -274,7 +380,19 @@ Public Class MasterBaseNew
     ''' to the focused control.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyCode As System.Windows.Forms.Keys) As Boolean
-
+        Select Case keyCode
+            Case Keys.Control Or Keys.A
+                _Save()
+            Case Keys.Alt Or Keys.D
+                _Delete()
+            Case Keys.Alt Or Keys.C
+                _CreateNew()
+            Case Keys.Escape
+                _Close()
+            Case Else
+                Return MyBase.ProcessCmdKey(msg, keyCode)
+        End Select
+        Return True
     End Function
     Protected Function IsInDefaultMode() As Boolean
 
