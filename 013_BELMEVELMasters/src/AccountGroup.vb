@@ -35,6 +35,56 @@ End Interface
     Inherits BaseMasterEntity
     Implements IAccountGroup
 
+#Region "Member variables"
+    Private m_sID As String
+    Private m_sName As String
+    Private m_sAlterId As Integer
+    Private m_sReservedName As String
+    Private m_lNature As eNature
+    Private m_iPosition As Integer
+    Private m_bDeemedPositive As Boolean
+    Private m_bIsRevenue As Boolean
+    Private m_bCostCentreOn As Boolean
+    Private m_bTrackNegativeBalance As Boolean
+    Private m_bCondensed As Boolean
+    Private m_bBillWise As Boolean
+    Private m_bIsAddable As Boolean
+    Private m_bIsDefault As Boolean
+    Private m_bIsReadOnly As Boolean
+    Private m_bSubLedger As Boolean
+    Private m_sStateName As eStateName
+    Private m_eSection As eTCSSectionNumber
+    Private m_VchType As eVoucherType
+    Private isEECObject As Boolean
+    ''' <summary>Nature of stock (eNoS), gross-profit use (eIfGP), calculable and allocation flags.</summary>
+    Private NatureOfStock As Integer
+    Private ItemForGP As Integer
+    Private ItemForCalc As Boolean
+    Private MethodOFAddAlloc As Integer
+    ''' <summary>True for a primary group (one with no parent group).</summary>
+    Private IsParent As Boolean
+    ''' <summary>The parent group: a primary group (eAccountGroup) or an account group.</summary>
+    Private Parent As Object
+    <NonSerialized()> Private m_childView As AliasAccountGroupView
+    Private m_dsChildData As New DataSet
+    Private Const m_version As String = "VERSION"
+    ' XML tags of the group export.
+    Private Const tagParent As String = "PARENT"
+    Private Const tagL1EECParty As String = "EECPARTY"
+    Private Const tagL2EECSubGroup As String = "EECSUBGROUP"
+    Private Const tagL3EECGroup As String = "EECGROUP"
+    Private Const tagL4AssociatedLedger As String = "ASSOCIATEDLEDGER"
+    Private Const tagGroupName As String = "NAME"
+    Private Const tagNature As String = "NATURE"
+    Private Const tagEECCode As String = "EECCODE"
+
+    ''' <summary>True when another group sits under this one.</summary>
+    Private Function HasChildren() As Boolean
+        If m_view Is Nothing OrElse Not m_view.DataTable.Columns.Contains("ParentID") Then Return False
+        Return m_view.DataTable.Select("ParentID = " & PrimaryKey).Length > 0
+    End Function
+#End Region
+
 #Region "Constructor"
 
     ''' <summary>
@@ -83,29 +133,29 @@ End Interface
         Get
             Select Case CType(Me.NatureOfStock, eNoS)
                 Case eNoS.AffectStock
-                    Return Common.Client & "_STK_" & Me.GroupName
+                    Return Client & "_STK_" & Me.GroupName
                 Case eNoS.NA
                     Select Case CType(Me.ItemForGP, eIfGP)
                         Case eIfGP.Income
                             Select Case CType(Me.Nature, eNature)
                                 Case eNature.Liability
-                                    Return Common.Client & "_LBI_" & Me.GroupName
+                                    Return Client & "_LBI_" & Me.GroupName
                                 Case Else
 
                             End Select
                         Case eIfGP.Expense
                             Select Case CType(Me.Nature, eNature)
                                 Case eNature.Asset
-                                    Return Common.Client & "_ASE_" & Me.GroupName
+                                    Return Client & "_ASE_" & Me.GroupName
                                 Case Else
-                                    Return Common.Client & "_EXP_" & Me.GroupName
+                                    Return Client & "_EXP_" & Me.GroupName
                             End Select
                         Case eIfGP.NA
                             Select Case Me.IsPrimary
                                 Case Primary.Yes
-                                    Return Common.Client & "_PG_" & Me.GroupName
+                                    Return Client & "_PG_" & Me.GroupName
                                 Case Primary.No, Primary.NA
-                                    Return Common.Client & "_GRP_" & Me.GroupName
+                                    Return Client & "_GRP_" & Me.GroupName
                             End Select
                     End Select
             End Select
@@ -405,29 +455,29 @@ End Interface
             'Wrong Entry Is Not Allowed In Group 
             Select Case CType(Me.NatureOfStock, eNoS)
                 Case eNoS.AffectStock
-                    Id = common.Client & "_STK_" & Me.GroupName
+                    Id = Client & "_STK_" & Me.GroupName
                 Case eNoS.NA
                     Select Case CType(Me.ItemForGP, eIfGP)
                         Case eIfGP.Income
                             Select Case CType(Me.Nature, eNature)
                                 Case eNature.Liability
-                                    Id = common.Client & "_LBI_" & Me.GroupName
+                                    Id = Client & "_LBI_" & Me.GroupName
                                 Case Else
 
                             End Select
                         Case eIfGP.Expense
                             Select Case CType(Me.Nature, eNature)
                                 Case eNature.Asset
-                                    Id = common.Client & "_ASE_" & Me.GroupName
+                                    Id = Client & "_ASE_" & Me.GroupName
                                 Case Else
-                                    Id = common.Client & "_EXP_" & Me.GroupName
+                                    Id = Client & "_EXP_" & Me.GroupName
                             End Select
                         Case eIfGP.NA
                             Select Case Me.IsPrimary
                                 Case True
-                                    Id = common.Client & "_PG_" & Me.GroupName
+                                    Id = Client & "_PG_" & Me.GroupName
                                 Case False
-                                    Id = common.Client & "_GRP_" & Me.GroupName
+                                    Id = Client & "_GRP_" & Me.GroupName
                             End Select
                     End Select
             End Select

@@ -6,7 +6,7 @@ Namespace Global.BELMEVEL.UI.Controls
         Inherits ComboBox
 
         Public Sub New()
-            DropDownStyle = ComboBoxStyle.DropDownList
+            DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         End Sub
     End Class
 End Namespace

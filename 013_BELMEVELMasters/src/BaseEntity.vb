@@ -106,6 +106,24 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
         mEntityHasChanged = True
     End Sub
 
+    ''' <summary>
+    ''' Puts a record's values into its row: each public readable property of a simple type (text,
+    ''' number, date, flag, enumeration as its number) declared by the record's class goes to the
+    ''' column of the same name.
+    ''' </summary>
+    Protected Sub SaveEntity(ByVal entity As BaseEntity)
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.DeclaredOnly
+        For Each p As Reflection.PropertyInfo In entity.GetType().GetProperties(flags)
+            If Not p.CanRead OrElse p.GetIndexParameters().Length > 0 Then Continue For
+            Dim t As Type = p.PropertyType
+            If t.IsEnum Then
+                entity.SetColumnValue(p.Name, Convert.ToInt32(p.GetValue(entity, Nothing)))
+            ElseIf t.IsPrimitive OrElse t Is GetType(String) OrElse t Is GetType(Decimal) OrElse t Is GetType(Date) Then
+                entity.SetColumnValue(p.Name, p.GetValue(entity, Nothing))
+            End If
+        Next
+    End Sub
+
     Protected Function FieldValue(ByVal column As String) As Object
         Return GetColumnValue(column)
     End Function

@@ -41,6 +41,18 @@ Public Module GeneralMaster
 #End Region
 
 #Region "General Master Function"
+    ''' <summary>Logs an exception of a master screen (thread, message, stack, source, screen).</summary>
+    Public Sub UpdateExceptionDB(ByVal threadId As Integer, ByVal message As String, ByVal stackTrace As String, ByVal source As String, ByVal screen As String)
+        log4net.LogManager.GetLogger(GetType(GeneralMaster)).Error(String.Format("[{0}] {1} (thread {2}, {3}){4}{5}", screen, message, threadId, source, Environment.NewLine, stackTrace))
+    End Sub
+
+    ''' <summary>The code of the company in use, the prefix of the IDs of its masters.</summary>
+    Public ReadOnly Property Client() As String
+        Get
+            Return CompanyDatabaseName(GetDatabase())
+        End Get
+    End Property
+
     ''' <summary>Rows of a query on the company database.</summary>
     Public Function GetDataTable(ByVal sql As String) As DataTable
         Return New DBMisc().GetDataTableSQL(sql)
