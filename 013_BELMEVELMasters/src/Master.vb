@@ -864,6 +864,11 @@ Public Class MasterXML
 
 #Region "Individual XML"
 
+    ''' <summary>Writes an export's XML text to its output file (replacing the file).</summary>
+    Private Sub FileStream(ByVal outputFilename As String, ByVal xml As String)
+        System.IO.File.WriteAllText(outputFilename, xml, System.Text.Encoding.UTF8)
+    End Sub
+
     ''' <summary>
     ''' Each single-type export wraps one fragment in the header and footer and writes the whole
     ''' text in one call.
