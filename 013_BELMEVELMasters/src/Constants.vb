@@ -1,4 +1,12 @@
 Public Class Constants
+    ' Messages of the master screens (shown through ErrorHandler.CleanString).
+    Public Const ERR_LOAD As String = "The data could not be loaded."
+    Public Const ERR_SAVE As String = "The data could not be saved."
+    Public Const UI_CANT_DEL As String = "This record is in use and cannot be deleted."
+    Public Const UI_REQUIREDTYPE As String = "Please select a type."
+    Public Const UI_REQUIRED_MRP As String = "Please select an MRP entry."
+    ''' <summary>Caption of the master screens' message boxes.</summary>
+    Public Const gblMessageHeading As String = "Masters"
     ' Column names of the stock item row (StockItem).
     Public Const STOCKITEM_ADDITIONALUNITS As String = "Additionalunits"
     Public Const STOCKITEM_BASEUNITS As String = "Baseunits"

@@ -18,6 +18,7 @@ Public Class StockCategory
 
 
 #Region "private member variables"
+    Private Shared ReadOnly logger As log4net.ILog = log4net.LogManager.GetLogger(GetType(StockCategory))
     ''' <summary>
     ''' Typed reference to the parent view. It stays Nothing when the parameterless constructor
     ''' is used.
