@@ -124,6 +124,29 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
         Next
     End Sub
 
+    ''' <summary>The record's column values by name (read and written on its row).</summary>
+    Protected ReadOnly Property _dataCache() As ColumnValues
+        Get
+            Return New ColumnValues(Me)
+        End Get
+    End Property
+
+    ''' <summary>A record's column values by name: Item reads and writes the record's row.</summary>
+    Protected NotInheritable Class ColumnValues
+        Private ReadOnly mEntity As BaseEntity
+        Friend Sub New(ByVal entity As BaseEntity)
+            mEntity = entity
+        End Sub
+        Default Public Property Item(ByVal column As String) As Object
+            Get
+                Return mEntity.GetColumnValue(column)
+            End Get
+            Set(ByVal value As Object)
+                mEntity.SetColumnValue(column, value)
+            End Set
+        End Property
+    End Class
+
     Protected Function FieldValue(ByVal column As String) As Object
         Return GetColumnValue(column)
     End Function

@@ -7,6 +7,23 @@ Public Class Constants
     Public Const UI_REQUIRED_MRP As String = "Please select an MRP entry."
     ''' <summary>Caption of the master screens' message boxes.</summary>
     Public Const gblMessageHeading As String = "Masters"
+    ' Column names of the unit of measure, type of item and stock group rows (their _dataCache).
+    Public Const cALTERID As String = "AlterID"
+    Public Const cFLD_NAME As String = "Name"
+    Public Const cFLD_DESCRIPTION As String = "Description"
+    Public Const cFLD_eTYPEOFITEM As String = "TypeOfItem"
+    Public Const cFLD_UOM_FORMALNAME As String = "FormalName"
+    Public Const cFLD_ISSIMPLE As String = "IsSimple"
+    Public Const cFLD_DECIMALPLACES As String = "DecimalPlaces"
+    Public Const cFLD_CONVERSION As String = "Conversion"
+    Public Const cFLD_UOM_BASEUNIT_ID As String = "BaseUnitID"
+    Public Const cFLD_UOM_BASEUNIT_NAME As String = "BaseUnitName"
+    Public Const cFLD_UOM_ADDITIONALUNIT_ID As String = "AdditionalUnitID"
+    Public Const cFLD_UOM_ADDITIONALUNIT_NAME As String = "AdditionalUnitName"
+    ''' <summary>First number of the automatic codes of new masters.</summary>
+    Public Const AUTO_INCREMENT_START As Integer = 1
+    ''' <summary>ID of the primary stock group (the root of the stock groups).</summary>
+    Public Const PRIMARY_STOCK_GROUP_ID As Integer = 1
     ' Column names of the stock item row (StockItem).
     Public Const STOCKITEM_ADDITIONALUNITS As String = "Additionalunits"
     Public Const STOCKITEM_BASEUNITS As String = "Baseunits"

@@ -16,7 +16,7 @@ Imports belmevel.Inventory
 	Implements IStockGroup
 
 #Region "Private Declarations"
-       Private Shared AutoCode As Integer = valnotec.TPPIAPI.CONSTANTS.AUTO_INCREMENT_START
+       Private Shared AutoCode As Integer = CONSTANTS.AUTO_INCREMENT_START
 
 #End Region 'Private Declarations
 
@@ -167,8 +167,8 @@ Imports belmevel.Inventory
                LastCommand = CommandOperation.Add
                ' New groups are always placed under the primary stock group, replacing any parent
                ' set before the first save, and take that group's ID as their RemoteID.
-               ParentGroupID = Utils.toInteger(valnotec.TPPIAPI.CONSTANTS.PRIMARY_STOCK_GROUP_ID)
-               MyBase.RemoteID = CStr(valnotec.TPPIAPI.CONSTANTS.PRIMARY_STOCK_GROUP_ID)
+               ParentGroupID = Utils.toInteger(CONSTANTS.PRIMARY_STOCK_GROUP_ID)
+               MyBase.RemoteID = CStr(CONSTANTS.PRIMARY_STOCK_GROUP_ID)
            End If
            Me.View.ExecuteIDCommand(CType(LastCommand, CommandOperation))
            GetResult()

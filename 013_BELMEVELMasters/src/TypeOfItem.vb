@@ -16,7 +16,7 @@ Imports belmevel.BELMEVELDebug
 	Implements ITypeOfItem
 
 #Region "Private Declarations"
-	Private Shared AutoCode As Integer = valnotec.TPPIAPI.CONSTANTS.AUTO_INCREMENT_START
+	Private Shared AutoCode As Integer = CONSTANTS.AUTO_INCREMENT_START
 #End Region 'Private Declarations
 
 #Region "Constructors"

@@ -13,7 +13,7 @@ Imports belmevel.Accounting
        Inherits BaseMasterEntity
 	Implements IUnitOfMeasure
 
-	Private Shared AutoCode As Integer = valnotec.TPPIAPI.CONSTANTS.AUTO_INCREMENT_START
+	Private Shared AutoCode As Integer = CONSTANTS.AUTO_INCREMENT_START
 
        Public Sub New(ByVal _view As UnitOfMeasureView, ByVal row As DataRow)
            MyBase.New(_view, row)
