@@ -145,7 +145,31 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
                 mEntity.SetColumnValue(column, value)
             End Set
         End Property
+
+        ''' <summary>A column of a section of the record (the section is the record's one row).</summary>
+        Default Public Property Item(ByVal section As Integer, ByVal column As Object) As Object
+            Get
+                Return mEntity.GetColumnValue(CStr(column))
+            End Get
+            Set(ByVal value As Object)
+                mEntity.SetColumnValue(CStr(column), value)
+            End Set
+        End Property
     End Class
+
+    ''' <summary>The section of the record's own columns, for mData and SetValueToCell.</summary>
+    Protected Const colBaseMetaData As Integer = 0
+
+    ''' <summary>The record's column values by section and name.</summary>
+    Protected ReadOnly Property mData() As ColumnValues
+        Get
+            Return New ColumnValues(Me)
+        End Get
+    End Property
+
+    Protected Sub SetValueToCell(ByVal section As Integer, ByVal column As Object, ByVal value As Object)
+        SetColumnValue(CStr(column), value)
+    End Sub
 
     Protected Function FieldValue(ByVal column As String) As Object
         Return GetColumnValue(column)
