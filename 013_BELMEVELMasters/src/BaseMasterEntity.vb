@@ -103,6 +103,22 @@ End Sub
     '''<param name="windowID">Window ID - Should match with the control.Id in the application</param>
     ''' <param name="IsDeleted">True when called from delete methods.</param>
     ''' <remarks></remarks>
+    ''' <summary>
+    ''' Saves a copy of the record under a new name: a new row with the record's values (no key),
+    ''' which the record then stands for.
+    ''' </summary>
+    Public Overridable Sub SaveAs(ByVal newName As String)
+        If m_row IsNot Nothing AndAlso m_view IsNot Nothing Then
+            Dim copy As DataRow = m_view.CreateRow()
+            For Each c As DataColumn In m_row.Table.Columns
+                If copy.Table.Columns.Contains(c.ColumnName) AndAlso c.ColumnName <> m_view.PrimaryKeyFieldName AndAlso Not c.AutoIncrement Then copy(c.ColumnName) = m_row(c)
+            Next
+            m_row = copy
+        End If
+        Name = newName
+        Save()
+    End Sub
+
     Public Sub SaveVersionHistory(ByVal windowID As String, Optional ByVal IsDeleted As Boolean = False, Optional ByVal name As String = "")
 
     End Sub
