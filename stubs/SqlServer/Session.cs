@@ -32,13 +32,12 @@ namespace SqlServer
         long rowcount;
         int lastError;
         Dictionary<string, Variable> vars = new Dictionary<string, Variable>(StringComparer.OrdinalIgnoreCase);
-        Dictionary<string, bool> textColumns;
+        Dictionary<string, char> textColumns;
         readonly HashSet<string> attached = new HashSet<string>(StringComparer.OrdinalIgnoreCase);
         TdsWriter w;
         bool inProc;
         static long nextTran;
         byte[] tranId = new byte[8];
-        static readonly object ddlLock = new object();
 
         // The catalog views the program's scripts may ask (sysobjects, sys.*, INFORMATION_SCHEMA.*), over SQLite's own.
         static readonly string[] CatalogViews =
@@ -77,9 +76,13 @@ namespace SqlServer
 
         static readonly bool Trace = Environment.GetEnvironmentVariable("SQLSERVER_TRACE") == "1";
 
+        // The file of a database: names compare without case, a new file keeps the name as written.
         public static string PathOf(string db)
         {
-            return Path.Combine(Program.DataFolder, db.Trim().ToLowerInvariant() + ".db");
+            string name = db.Trim() + ".db";
+            foreach (var f in Directory.GetFiles(Program.DataFolder, "*.db"))
+                if (string.Equals(Path.GetFileName(f), name, StringComparison.OrdinalIgnoreCase)) return f;
+            return Path.Combine(Program.DataFolder, name);
         }
 
         public void Open(string db)
@@ -401,10 +404,17 @@ namespace SqlServer
                 case "ROLLBACK": RollbackTran(w); return;
                 case "SAVE": case "GRANT": case "DENY": case "REVOKE": case "DBCC": case "CHECKPOINT": return;
                 case "USE": Use(b.Text); return;
+                case "OPEN": case "FETCH": case "CLOSE": case "DEALLOCATE": CursorStatement(t); return;
                 case "BACKUP": case "RESTORE": BackupRestore(t); return;
                 case "EXEC": case "EXECUTE": ExecStatement(t); return;
                 case "TRUNCATE":
-                    { var q = new List<Tok> { Translator.Raw("DELETE FROM") }; q.AddRange(t.Skip(2)); Query(q, 0xC4); return; }
+                    {
+                        // TRUNCATE TABLE also restarts the table's IDENTITY numbering
+                        var q = new List<Tok> { Translator.Raw("DELETE FROM") }; q.AddRange(t.Skip(2)); Query(q, 0xC4);
+                        try { using (var c = conn.CreateCommand()) { c.CommandText = "DELETE FROM sqlite_sequence WHERE name = @n COLLATE NOCASE"; c.Parameters.AddWithValue("@n", t[t.Count - 1].Text); c.ExecuteNonQuery(); } }
+                        catch (SqliteException) { }
+                        return;
+                    }
                 case "CREATE": case "ALTER": case "DROP": Ddl(s); return;
                 case "SELECT":
                     if (b != null && IsAssignSelect(t)) { AssignSelect(t); return; }
@@ -417,10 +427,50 @@ namespace SqlServer
                     }
                     Query(t, 0xC1); return;
                 case "INSERT": Query(t, 0xC3); return;
-                case "UPDATE": Query(t, 0xC5); return;
+                case "UPDATE": Query(Schema.UpdateFrom(t), 0xC5); return;
                 case "DELETE": Query(t, 0xC4); return;
                 default: Query(t, 0); return;
             }
+        }
+
+        class Cursor { public List<Tok> Query; public List<object[]> Rows; public int Next; }
+        readonly Dictionary<string, Cursor> cursors = new Dictionary<string, Cursor>(StringComparer.OrdinalIgnoreCase);
+        long fetchStatus = -1;
+
+        // OPEN c / FETCH [NEXT] FROM c INTO @a, @b / CLOSE c / DEALLOCATE c: the rows are read at OPEN.
+        void CursorStatement(List<Tok> t)
+        {
+            int from = t.FindIndex(x => x.Is("FROM"));
+            string name = CursorName(t, from);
+            Cursor c;
+            if (!cursors.TryGetValue(name, out c)) throw new TSqlError(16916, "A cursor with the name '" + name + "' does not exist.");
+            if (t[0].Is("OPEN"))
+            {
+                c.Rows = new List<object[]>(); c.Next = 0;
+                using (var cmd = Command(c.Query))
+                using (var r = cmd.ExecuteReader())
+                    while (r.Read()) { var row = new object[r.FieldCount]; for (int i = 0; i < row.Length; i++) row[i] = r.IsDBNull(i) ? null : r.GetValue(i); c.Rows.Add(row); }
+            }
+            else if (t[0].Is("FETCH"))
+            {
+                if (c.Rows == null) throw new TSqlError(16917, "Cursor is not open.");
+                int into = t.FindIndex(x => x.Is("INTO"));
+                if (c.Next >= c.Rows.Count) { fetchStatus = -1; return; }
+                var row = c.Rows[c.Next++]; fetchStatus = 0;
+                if (into > 0)
+                {
+                    var targets = t.Skip(into + 1).Where(x => x.Kind == TokKind.Var).ToList();
+                    for (int i = 0; i < targets.Count && i < row.Length; i++) vars[targets[i].Text].Value = Coerce(row[i], vars[targets[i].Text].Type);
+                }
+            }
+            else if (t[0].Is("CLOSE")) c.Rows = null;
+            else cursors.Remove(name);
+        }
+
+        static string CursorName(List<Tok> t, int from)
+        {
+            if (from > 0 && from + 1 < t.Count) return t[from + 1].Text;
+            return t.Count > 1 ? (t[1].Is("GLOBAL") && t.Count > 2 ? t[2].Text : t[1].Text) : "";
         }
 
         static int IndexAtDepth0(List<Tok> t, string word)
@@ -455,6 +505,13 @@ namespace SqlServer
 
         void Declare(List<Tok> t)
         {
+            // DECLARE name CURSOR [options] FOR select
+            int forAt = t.FindIndex(x => x.Is("FOR"));
+            if (t.Count > 2 && t[1].Kind != TokKind.Var && t.Any(x => x.Is("CURSOR")) && forAt > 0)
+            {
+                cursors[t[1].Text] = new Cursor { Query = t.Skip(forAt + 1).ToList() };
+                return;
+            }
             foreach (var item in SplitArgs(t, 1, t.Count))
             {
                 if (item.Count < 2 || item[0].Kind != TokKind.Var) continue;
@@ -794,6 +851,8 @@ namespace SqlServer
             if (what == "TABLE" && create) { Query(Schema.CreateTable(t), 0); return; }
             if (what == "TABLE" && alter)
             {
+                int df = t.FindIndex(x => x.Is("DEFAULT")), forAt = t.FindLastIndex(x => x.Is("FOR"));
+                if (df > 0 && forAt > df && t.Any(x => x.Is("ADD"))) { AddDefault(t, df, forAt); return; }
                 foreach (var q in Schema.AlterTable(t)) Query(q, 0);
                 return;
             }
@@ -881,13 +940,59 @@ namespace SqlServer
             return declared.TryGetValue(key, out type) ? type : null;
         }
 
+        // ALTER TABLE t ADD [CONSTRAINT c] DEFAULT (x) FOR col: SQLite has no such ALTER, so the default is
+        // written into the table's stored definition (a change SQLite documents as safe: no data moves).
+        void AddDefault(List<Tok> t, int df, int forAt)
+        {
+            int i = 2; while (i + 2 < t.Count && t[i + 1].IsOp(".")) i += 2;
+            string table = t[i].Text, column = t[forAt + 1].Text;
+            string expr = new Translator(this).Translate(t.GetRange(df + 1, forAt - df - 1));
+            string sql;
+            using (var c = conn.CreateCommand())
+            {
+                c.CommandText = "SELECT sql FROM main.sqlite_master WHERE type = 'table' AND name = @t COLLATE NOCASE"; c.Parameters.AddWithValue("@t", table);
+                sql = c.ExecuteScalar() as string;
+            }
+            if (sql == null) throw new TSqlError(4902, "Cannot find the object \"" + table + "\" because it does not exist or you do not have permissions.");
+            var toks = Lexer.Lex(sql); int d = 0, start = -1;
+            for (int k = 0; k < toks.Count; k++)
+            {
+                if (toks[k].IsOp("(")) { if (d++ == 0) start = k + 1; continue; }
+                if (toks[k].IsOp(")") && --d > 0) continue;
+                if ((d == 1 && toks[k].IsOp(",")) || (d == 0 && toks[k].IsOp(")")))
+                {
+                    if (start >= 0 && start < k && toks[start].IsName && toks[start].Text.Equals(column, StringComparison.OrdinalIgnoreCase))
+                    {
+                        if (toks.Skip(start).Take(k - start).Any(x => x.Is("DEFAULT"))) return;
+                        sql = sql.Substring(0, toks[k].Pos) + " DEFAULT (" + expr + ")" + sql.Substring(toks[k].Pos);
+                        long version;
+                        using (var c = conn.CreateCommand()) { c.CommandText = "PRAGMA schema_version"; version = (long)c.ExecuteScalar(); }
+                        Exec("PRAGMA writable_schema = ON");
+                        using (var c = conn.CreateCommand())
+                        {
+                            c.CommandText = "UPDATE main.sqlite_master SET sql = @s WHERE type = 'table' AND name = @t COLLATE NOCASE";
+                            c.Parameters.AddWithValue("@s", sql); c.Parameters.AddWithValue("@t", table); c.ExecuteNonQuery();
+                        }
+                        Exec("PRAGMA schema_version = " + (version + 1));
+                        Exec("PRAGMA writable_schema = OFF");
+                        return;
+                    }
+                    start = k + 1;
+                    if (d == 0) break;
+                }
+            }
+            throw new TSqlError(1752, "Column '" + column + "' in table '" + table + "' is invalid for creating a default constraint.");
+        }
+
         // ---------------- ITranslateContext ----------------
 
-        public bool IsTextColumn(string name)
+        // 'T' when every table that has a column of this name declares it text, 'N' when every one declares it
+        // a number, else '?'.
+        public char ColumnKind(string name)
         {
             if (textColumns == null)
             {
-                var map = new Dictionary<string, bool>(StringComparer.OrdinalIgnoreCase);
+                var map = new Dictionary<string, char>(StringComparer.OrdinalIgnoreCase);
                 var tables = new List<string>();
                 using (var c = conn.CreateCommand())
                 {
@@ -903,22 +1008,37 @@ namespace SqlServer
                             using (var r = c.ExecuteReader())
                                 while (r.Read())
                                 {
-                                    bool text = IsTextType(r.GetString(1)) && !r.GetString(1).ToLowerInvariant().Contains("uniqueidentifier");
-                                    bool prev;
-                                    if (string.IsNullOrEmpty(r.GetString(1))) continue;
-                                    map[r.GetString(0)] = map.TryGetValue(r.GetString(0), out prev) ? prev && text : text;
+                                    char kind = KindOf(r.GetString(1)); char prev;
+                                    map[r.GetString(0)] = map.TryGetValue(r.GetString(0), out prev) && prev != kind ? '?' : kind;
                                 }
                         }
                         catch (SqliteException) { }
                     }
                 textColumns = map;
             }
-            bool v; return textColumns.TryGetValue(name, out v) && v;
+            char v; return textColumns.TryGetValue(name, out v) ? v : '?';
+        }
+
+        static char KindOf(string type)
+        {
+            type = (type ?? "").ToLowerInvariant();
+            if (type.Contains("uniqueidentifier") || type.Contains("date") || type == "") return '?';
+            if (IsTextType(type)) return 'T';
+            if (type.Contains("int") || type.Contains("dec") || type.Contains("num") || type.Contains("money") || type.Contains("float") || type.Contains("real") || type == "bit") return 'N';
+            return '?';
+        }
+
+        public char VariableKind(string name)
+        {
+            Variable v;
+            if (!vars.TryGetValue(name, out v)) return '?';
+            if (v.IsText) return 'T';
+            if (v.Type != null) return KindOf(v.Type);
+            return v.Value is string ? 'T' : v.Value is long || v.Value is double ? 'N' : '?';
         }
 
         public bool IsTableVariable(string name) { Variable v; return vars.TryGetValue(name, out v) && v.Type == "table"; }
 
-        public bool IsTextVariable(string name) { Variable v; return vars.TryGetValue(name, out v) && (v.IsText || (v.Type == null && v.Value is string)); }
 
         public void Attach(string database)
         {
@@ -944,7 +1064,7 @@ namespace SqlServer
                 case "@@VERSION": return "Microsoft SQL Server 2012 (stand-in over SQLite)";
                 case "@@SERVERNAME": return "SqlServer";
                 case "@@SPID": return 51L;
-                case "@@FETCH_STATUS": return -1L;
+                case "@@FETCH_STATUS": return fetchStatus;
                 default: return null;
             }
         }
