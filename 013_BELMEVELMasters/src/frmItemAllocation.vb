@@ -3,6 +3,7 @@ Imports BELMEVEL.Common.Trace
 Imports Syncfusion.Windows.Forms.Grid
 Imports TPPIAPI
 Partial Public Class frmItemAllocation
+    Private Shared ReadOnly log As log4net.ILog = log4net.LogManager.GetLogger(GetType(frmItemAllocation))
     Private sBaseUnit As String
     Public lbl_ActualQuantity As System.Windows.Forms.Label
     Public lbl_Amount As System.Windows.Forms.Label

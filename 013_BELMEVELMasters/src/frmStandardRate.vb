@@ -5,6 +5,7 @@ Imports TPPIAPI.DataClass
 Imports TPPIAPI
 
 Partial Public Class frmStandardRate
+    Private Shared ReadOnly log As log4net.ILog = log4net.LogManager.GetLogger(GetType(frmStandardRate))
 
 #Region " Constructor "
 
