@@ -262,12 +262,13 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
         End Get
     End Property
 
-    Public Property UDF(ByVal name As String) As Object Implements IBaseEntity.UDF
+    ''' <summary>A column of the record's row by name (user-defined fields are columns too).</summary>
+    Default Public Property UDF(ByVal name As String) As Object Implements IBaseEntity.UDF
         Get
-            Return Nothing
+            Return GetColumnValue(name)
         End Get
         Set(ByVal value As Object)
-
+            SetColumnValue(name, value)
         End Set
     End Property
 #End Region
