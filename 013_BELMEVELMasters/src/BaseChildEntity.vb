@@ -20,9 +20,10 @@ Public MustInherit Class BaseChildEntity : Inherits BaseEntity : Implements IBas
 #Region "Properties"
 	Public Overrides Property ErrorMessages() As System.Collections.ArrayList
 		Get
-			Return Nothing
+			Return MyBase.ErrorMessages
 		End Get
 		Set(ByVal Value As System.Collections.ArrayList)
+			MyBase.ErrorMessages = Value
 		End Set
 	End Property
 

@@ -171,6 +171,60 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
         SetColumnValue(CStr(column), value)
     End Sub
 
+    Private mException As Exception
+    Private mErrorMessages As New ArrayList
+    Private mOwnerID As Object
+
+    ''' <summary>Why the record could not be validated or saved (its error messages).</summary>
+    Protected Property Exception() As Exception
+        Get
+            If mException Is Nothing Then
+                Dim text As String = "The record is not valid."
+                If ErrorMessages IsNot Nothing AndAlso ErrorMessages.Count > 0 Then text = String.Join(Environment.NewLine, ErrorMessages.ToArray().Select(Function(m) CStr(m)))
+                Return New Exception(text)
+            End If
+            Return mException
+        End Get
+        Set(ByVal value As Exception)
+            mException = value
+        End Set
+    End Property
+
+    ''' <summary>The record's key (its primary key column).</summary>
+    Public Function GetEntityId() As Integer
+        Return PrimaryKey
+    End Function
+
+    Protected Function GetFieldValue(ByVal column As String) As Object
+        Return GetColumnValue(column)
+    End Function
+
+    ''' <summary>True until the record's row is in the database.</summary>
+    Public ReadOnly Property IsNew() As Boolean
+        Get
+            Return m_row Is Nothing OrElse m_row.RowState = DataRowState.Added OrElse m_row.RowState = DataRowState.Detached
+        End Get
+    End Property
+
+    ''' <summary>The record that owns this one (the owner of its view).</summary>
+    Protected ReadOnly Property ParentEntity() As BaseEntity
+        Get
+            If m_view Is Nothing Then Return Nothing
+            Return m_view.Owner
+        End Get
+    End Property
+
+    ''' <summary>Key of the owning record (the owner's key unless set).</summary>
+    Protected Property OwnerID() As Object
+        Get
+            If mOwnerID Is Nothing AndAlso ParentEntity IsNot Nothing Then Return ParentEntity.PrimaryKey
+            Return mOwnerID
+        End Get
+        Set(ByVal value As Object)
+            mOwnerID = value
+        End Set
+    End Property
+
     Protected Function FieldValue(ByVal column As String) As Object
         Return GetColumnValue(column)
     End Function
@@ -210,10 +264,10 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
 
     Public Overridable Property ErrorMessages() As System.Collections.ArrayList Implements IBaseEntity.ErrorMessages
         Get
-            Return Nothing
+            Return mErrorMessages
         End Get
         Set(ByVal Value As System.Collections.ArrayList)
-
+            mErrorMessages = Value
         End Set
     End Property
 
@@ -252,7 +306,9 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
 
     Public Overridable ReadOnly Property PrimaryKey() As Integer Implements IBaseEntity.PrimaryKey
         Get
-            Return Nothing
+            If m_view Is Nothing OrElse String.IsNullOrEmpty(m_view.PrimaryKeyFieldName) Then Return 0
+            Dim key As Object = GetColumnValue(m_view.PrimaryKeyFieldName, 0)
+            Return If(IsNumeric(key), CInt(key), 0)
         End Get
     End Property
 
