@@ -12,6 +12,10 @@ Public MustInherit Class BaseChildEntity : Inherits BaseEntity : Implements IBas
 	End Sub
 
 
+	Public Sub New()
+		MyBase.New()
+	End Sub
+
 	Public Sub New(ByVal _view As BaseView)
 		MyBase.New()
 		Bind(_view, Nothing)

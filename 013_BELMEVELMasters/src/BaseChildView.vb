@@ -39,13 +39,22 @@ Public MustInherit Class BaseChildView : Inherits BaseView : Implements IBaseChi
 	' This constructor call the Base Constructor with additonal parameters
 	' which make  specify if you wish to Load All Column in Views or only Primary Key
 	Public Sub New(ByVal owner As BaseEntity, ByVal sTableName As String, ByVal sPrimaryKeyFieldName As String, ByVal bLoadAllData As Boolean)
-		MyBase.New("", "")
+		MyBase.New(owner, sTableName, sPrimaryKeyFieldName, bLoadAllData)
 
 	End Sub
 
 	' This overload of constructor only take Primary key of the table
-	Public Sub New(ByVal owner As BaseEntity, ByVal sTableName As String, ByVal sPrimaryKeyFieldName As String)
+	''' <summary>A child view whose table and query come from the derived view.</summary>
+	Public Sub New(ByVal owner As BaseEntity)
+		MyBase.New(owner, "", "")
+	End Sub
+
+	Public Sub New()
 		MyBase.New("", "")
+	End Sub
+
+	Public Sub New(ByVal owner As BaseEntity, ByVal sTableName As String, ByVal sPrimaryKeyFieldName As String)
+		MyBase.New(owner, sTableName, sPrimaryKeyFieldName)
 	End Sub
 
 #End Region
@@ -64,8 +73,11 @@ Public MustInherit Class BaseChildView : Inherits BaseView : Implements IBaseChi
 #End Region
 
 #Region "Protected Methods"
+	''' <summary>The rows of the owner (OwnerEntityFieldName holds the owner's key).</summary>
 	Protected Overrides Function GetViewQuery() As String
-		Return ""
+		Dim query As String = MyBase.GetViewQuery()
+		If Owner IsNot Nothing AndAlso OwnerEntityFieldName <> "" Then query &= " WHERE " & OwnerEntityFieldName & " = " & Owner.PrimaryKey
+		Return query
 	End Function
 
 	''' <summary>
