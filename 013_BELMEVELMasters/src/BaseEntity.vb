@@ -225,6 +225,40 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
         End Set
     End Property
 
+    ''' <summary>Opens a transaction scope for the record's save (closed by DBCommit or DBRollback).</summary>
+    Protected Sub DBStart()
+        MasterTransaction.BeginScope()
+    End Sub
+
+    Protected Sub DBCommit()
+        MasterTransaction.CommitScope()
+        MasterTransaction.EndScope()
+    End Sub
+
+    ''' <summary>Rolls the save back and reports the failure.</summary>
+    Protected Sub DBRollback(ByVal ex As Exception)
+        MasterTransaction.RollbackScope()
+        MasterTransaction.EndScope()
+        Throw ex
+    End Sub
+
+    ''' <summary>Opens a transaction scope (closed by EndTransaction).</summary>
+    Protected Sub BeginTransaction()
+        MasterTransaction.BeginScope()
+    End Sub
+
+    Protected Sub CommitTransaction()
+        MasterTransaction.CommitScope()
+    End Sub
+
+    Protected Sub RollbackTransaction()
+        MasterTransaction.RollbackScope()
+    End Sub
+
+    Protected Sub EndTransaction()
+        MasterTransaction.EndScope()
+    End Sub
+
     Protected Function FieldValue(ByVal column As String) As Object
         Return GetColumnValue(column)
     End Function

@@ -128,14 +128,26 @@ Public MustInherit Class BaseView
         Dim row As DataRow = CType(entity, BaseEntity).Row
         If row Is Nothing Then Return
         If row.RowState = DataRowState.Detached Then DataTable.Rows.Add(row)
-        Using cn As New SqlClient.SqlConnection(SqlClientConnectionString(GetDatabase()))
+        Dim cn As SqlClient.SqlConnection = MasterTransaction.Connection
+        Dim own As Boolean = cn Is Nothing
+        If own Then cn = New SqlClient.SqlConnection(SqlClientConnectionString(GetDatabase()))
+        Try
             Using da As New SqlClient.SqlDataAdapter(GetSchemaQuery(), cn)
+                da.SelectCommand.Transaction = MasterTransaction.Transaction
                 Using cb As New SqlClient.SqlCommandBuilder(da)
                     cb.QuotePrefix = "[" : cb.QuoteSuffix = "]"
+                    da.InsertCommand = cb.GetInsertCommand()
+                    da.UpdateCommand = cb.GetUpdateCommand()
+                    da.DeleteCommand = cb.GetDeleteCommand()
+                    For Each cmd As SqlClient.SqlCommand In New SqlClient.SqlCommand() {da.InsertCommand, da.UpdateCommand, da.DeleteCommand}
+                        cmd.Transaction = MasterTransaction.Transaction
+                    Next
                     da.Update(New DataRow() {row})
                 End Using
             End Using
-        End Using
+        Finally
+            If own Then cn.Dispose()
+        End Try
         If Not ChildList.Contains(entity) Then ChildList.Add(entity)
     End Sub
 
