@@ -16,6 +16,16 @@ Public Class BaseAliasEntity : Inherits BaseChildEntity
 	End Sub
 #End Region
 
+	''' <summary>The alias text (the row's Alias column).</summary>
+	Protected Property m_text() As String
+		Get
+			Return CStr(GetColumnValue("Alias", ""))
+		End Get
+		Set(ByVal value As String)
+			SetColumnValue("Alias", value)
+		End Set
+	End Property
+
 #Region "Protected Methods"
 	Protected Overridable Function InternalContains(ByVal name As String) As Boolean
 		Return False

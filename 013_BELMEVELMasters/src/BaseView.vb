@@ -102,6 +102,26 @@ Public MustInherit Class BaseView
         End Get
     End Property
 
+    ''' <summary>Loads the view's rows when they are not loaded yet.</summary>
+    Protected Sub init()
+        If m_dataTable Is Nothing Then LoadView()
+    End Sub
+
+    ''' <summary>
+    ''' The record whose key is id, the view's rows read by sQuery when given (the table and key
+    ''' column name the view's own).
+    ''' </summary>
+    Protected Function GetByPrimaryKey(ByVal id As Integer, ByVal sTableName As String, ByVal sKeyFieldName As String, Optional ByVal sQuery As String = Nothing, Optional ByVal entityType As Type = Nothing) As IBaseEntity
+        If Not String.IsNullOrEmpty(sQuery) AndAlso m_dataTable Is Nothing Then m_dataTable = GetDataTable(sQuery)
+        Return GetEntity(GetDataRowByPrimaryKey(id))
+    End Function
+
+    ''' <summary>The record whose key column holds remoteID.</summary>
+    Protected Function GetByRemoteID(ByVal remoteID As String, ByVal sTableName As String, ByVal sKeyFieldName As String, Optional ByVal sQuery As String = Nothing, Optional ByVal entityType As Type = Nothing) As IBaseEntity
+        If Not String.IsNullOrEmpty(sQuery) AndAlso m_dataTable Is Nothing Then m_dataTable = GetDataTable(sQuery)
+        Return GetEntity(GetDataRowByPrimaryKey(remoteID))
+    End Function
+
     ''' <summary>A new record of the view, on a new row.</summary>
     Protected Function BaseCreate() As IBaseEntity
         Dim entity As IBaseEntity = GetEntityFromDataRow(CreateRow())
