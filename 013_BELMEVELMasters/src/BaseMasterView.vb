@@ -69,10 +69,21 @@ Public MustInherit Class BaseMasterView
 #Region " Public Methods "
 
     Public Function GetDataRowByRemoteID(ByVal remoteID As String) As DataRow Implements IBaseMasterView.GetDataRowByRemoteID
-
+        If remoteID Is Nothing OrElse Not DataTable.Columns.Contains("RemoteID") Then Return Nothing
+        For Each r As DataRow In DataTable.Rows
+            If r.RowState <> DataRowState.Deleted AndAlso CStr(If(IsDBNull(r("RemoteID")), "", r("RemoteID"))) = remoteID Then Return r
+        Next
+        Return Nothing
     End Function
-    Public Overridable Function GetByRemoteID(ByVal remoteID As String) As IBaseEntity Implements IBaseMasterView.GetByRemoteID
 
+    ''' <summary>The record whose key column holds remoteID.</summary>
+    Protected Overloads Function GetByRemoteID(ByVal remoteID As String, ByVal sTableName As String, ByVal sKeyFieldName As String, Optional ByVal sQuery As String = Nothing, Optional ByVal entityType As Type = Nothing) As IBaseEntity
+        If Not String.IsNullOrEmpty(sQuery) AndAlso Not IsLoaded Then DataTable = GetDataTable(sQuery) : IsLoaded = True
+        Return GetEntity(GetDataRowByPrimaryKey(remoteID))
+    End Function
+
+    Public Overridable Overloads Function GetByRemoteID(ByVal remoteID As String) As IBaseEntity Implements IBaseMasterView.GetByRemoteID
+        Return GetEntity(GetDataRowByRemoteID(remoteID))
     End Function
 
     ''' <summary>

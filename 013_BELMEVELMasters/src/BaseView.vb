@@ -112,15 +112,26 @@ Public MustInherit Class BaseView
     ''' column name the view's own).
     ''' </summary>
     Protected Function GetByPrimaryKey(ByVal id As Integer, ByVal sTableName As String, ByVal sKeyFieldName As String, Optional ByVal sQuery As String = Nothing, Optional ByVal entityType As Type = Nothing) As IBaseEntity
-        If Not String.IsNullOrEmpty(sQuery) AndAlso m_dataTable Is Nothing Then m_dataTable = GetDataTable(sQuery)
+        If Not String.IsNullOrEmpty(sQuery) AndAlso Not IsLoaded Then DataTable = GetDataTable(sQuery) : IsLoaded = True
         Return GetEntity(GetDataRowByPrimaryKey(id))
     End Function
 
-    ''' <summary>The record whose key column holds remoteID.</summary>
-    Protected Function GetByRemoteID(ByVal remoteID As String, ByVal sTableName As String, ByVal sKeyFieldName As String, Optional ByVal sQuery As String = Nothing, Optional ByVal entityType As Type = Nothing) As IBaseEntity
-        If Not String.IsNullOrEmpty(sQuery) AndAlso m_dataTable Is Nothing Then m_dataTable = GetDataTable(sQuery)
-        Return GetEntity(GetDataRowByPrimaryKey(remoteID))
+
+    ''' <summary>A new record of the view (same as BaseCreate).</summary>
+    Protected Function CreateEntity() As IBaseEntity
+        Return BaseCreate()
     End Function
+
+    ''' <summary>The filter the view's rows are read with (setting it reloads them when loaded).</summary>
+    Public Property Filter() As String
+        Get
+            Return m_filter
+        End Get
+        Set(ByVal value As String)
+            m_filter = value
+            If m_dataTable IsNot Nothing Then LoadView()
+        End Set
+    End Property
 
     ''' <summary>A new record of the view, on a new row.</summary>
     Protected Function BaseCreate() As IBaseEntity
