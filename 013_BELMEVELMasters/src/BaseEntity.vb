@@ -29,6 +29,13 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
         End Get
     End Property
 
+    ''' <summary>The view the record belongs to (same as m_view).</summary>
+    Protected ReadOnly Property BaseView() As BaseView
+        Get
+            Return m_view
+        End Get
+    End Property
+
     Public ReadOnly Property View() As IBaseView
         Get
             Return m_view

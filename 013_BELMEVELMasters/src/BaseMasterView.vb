@@ -76,6 +76,10 @@ Public MustInherit Class BaseMasterView
         Return Nothing
     End Function
 
+    Protected Function BaseGetByRemoteID(ByVal remoteID As String) As IBaseEntity
+        Return GetByRemoteID(remoteID)
+    End Function
+
     ''' <summary>The record whose key column holds remoteID.</summary>
     Protected Overloads Function GetByRemoteID(ByVal remoteID As String, ByVal sTableName As String, ByVal sKeyFieldName As String, Optional ByVal sQuery As String = Nothing, Optional ByVal entityType As Type = Nothing) As IBaseEntity
         If Not String.IsNullOrEmpty(sQuery) AndAlso Not IsLoaded Then DataTable = GetDataTable(sQuery) : IsLoaded = True

@@ -133,6 +133,15 @@ Public MustInherit Class BaseView
         End Set
     End Property
 
+    Protected Function BaseGetEntityFromDataRow(ByVal row As DataRow) As IBaseEntity
+        Return GetEntity(row)
+    End Function
+
+    ''' <summary>The view's rows as XML.</summary>
+    Public Function GetXML() As String
+        Return BaseGetXML()
+    End Function
+
     ''' <summary>A new record of the view, on a new row.</summary>
     Protected Function BaseCreate() As IBaseEntity
         Dim entity As IBaseEntity = GetEntityFromDataRow(CreateRow())
