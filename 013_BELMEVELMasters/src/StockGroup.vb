@@ -198,7 +198,7 @@ Imports belmevel.Inventory
            Get
                ' A new alias view is built on each read, keyed by LocalID as text; for example 42
                ' becomes "42".
-               Return New Views.AliasStockGroupView(ALIAS_ENTITYTYPE_STRING, LocalID.ToString)
+               Return New AliasStockGroupView(ALIAS_ENTITYTYPE_STRING, LocalID.ToString)
            End Get
        End Property
 #End Region

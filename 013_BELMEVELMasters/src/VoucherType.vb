@@ -612,7 +612,7 @@ Imports Extension
         End Get
     End Property
     Public Function CreateClassRow() As BELMEVEL.IVoucherClass Implements BELMEVEL.IVoucherType.CreateClassRow
-        mVoucherClass = New BELMEVEL.VoucherClass
+        mVoucherClass = New VoucherClass
         mVoucherClass.SetParent(Me)
         ' Unlike prefix, suffix, restart and POS rows, a class row goes into the child view
         ' immediately. It is then counted by HasVoucherClass and listed by ExistingClassIDs
@@ -697,7 +697,7 @@ End Class
     End Sub
 
     Public Function CreateVoucherType() As IVoucherType Implements IVoucherTypeView.CreateVoucherType
-        Dim mRow As Masters.IVoucherType = New Masters.VoucherTypes(Me)
+        Dim mRow As IVoucherType = New Masters.VoucherTypes(Me)
         Return mRow
     End Function
 
