@@ -8,6 +8,7 @@ namespace DevExpress.Utils
     {
         public string FormatString { get; set; } = "";
         public FormatType FormatType { get; set; }
+        public System.IFormatProvider Format { get; set; }
 
         public string GetDisplayText(object value)
         {

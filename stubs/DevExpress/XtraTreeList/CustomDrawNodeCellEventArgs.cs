@@ -10,6 +10,9 @@ namespace DevExpress.XtraTreeList
         public Nodes.TreeListNode Node { get; private set; }
         public string CellText { get; set; }
         public bool Handled { get; set; }
+        /// <summary>The column of the cell (the tree's text column).</summary>
+        public Columns.TreeListColumn Column { get; set; } = new Columns.TreeListColumn();
+        public int NodeImageIndex { get { return Node?.StateImageIndex ?? -1; } set { if (Node != null) Node.StateImageIndex = value; } }
     }
 
     public delegate void CustomDrawNodeCellEventHandler(object sender, CustomDrawNodeCellEventArgs e);

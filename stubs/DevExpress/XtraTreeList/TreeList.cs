@@ -49,7 +49,7 @@ namespace DevExpress.XtraTreeList
             foreach (System.Data.DataRow r in table.Rows)
             {
                 var node = new Nodes.TreeListNode(System.Convert.ToString(r[textField]), r);
-                var e = new CustomDrawNodeCellEventArgs(node, node.Text);
+                var e = new CustomDrawNodeCellEventArgs(node, node.Text) { Column = new Columns.TreeListColumn(textField) };
                 CustomDrawNodeCell?.Invoke(this, e);
                 node.Text = e.CellText;
                 var g = new GetStateImageEventArgs(node);

@@ -11,6 +11,18 @@ namespace DevExpress.XtraGrid.Columns
         public string FieldName { get { return Column?.DataPropertyName ?? fieldName; } set { fieldName = value; if (Column != null) Column.DataPropertyName = value; } }
         public string Caption { get { return Column?.HeaderText ?? caption; } set { caption = value; if (Column != null) Column.HeaderText = value; } }
         public bool Visible { get { return Column?.Visible ?? visible; } set { visible = value; if (Column != null) Column.Visible = value; } }
+        /// <summary>How the column's values are shown; a format string applies to the grid column.</summary>
+        public Utils.FormatInfo DisplayFormat { get; } = new Utils.FormatInfo();
+        public GridColumnSummaryItem SummaryItem { get; } = new GridColumnSummaryItem();
+        public Data.ColumnSortOrder SortOrder
+        {
+            get { return Column?.DataGridView?.SortedColumn == Column ? (Column.DataGridView.SortOrder == System.Windows.Forms.SortOrder.Descending ? Data.ColumnSortOrder.Descending : Data.ColumnSortOrder.Ascending) : Data.ColumnSortOrder.None; }
+            set
+            {
+                if (Column?.DataGridView == null || value == Data.ColumnSortOrder.None) return;
+                Column.DataGridView.Sort(Column, value == Data.ColumnSortOrder.Descending ? System.ComponentModel.ListSortDirection.Descending : System.ComponentModel.ListSortDirection.Ascending);
+            }
+        }
         public int Width { get { return Column?.Width ?? width; } set { width = value; if (Column != null) Column.Width = value; } }
     }
 }
