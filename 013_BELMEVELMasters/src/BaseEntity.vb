@@ -202,8 +202,8 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
         Return PrimaryKey
     End Function
 
-    Protected Function GetFieldValue(ByVal column As String) As Object
-        Return GetColumnValue(column)
+    Protected Function GetFieldValue(ByVal column As String, Optional ByVal defaultValue As Object = Nothing) As Object
+        Return GetColumnValue(column, defaultValue)
     End Function
 
     ''' <summary>True until the record's row is in the database.</summary>
@@ -214,17 +214,21 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
     End Property
 
     ''' <summary>The record that owns this one (the owner of its view).</summary>
-    Protected ReadOnly Property ParentEntity() As BaseEntity
+    Protected Property ParentEntity() As Object
         Get
-            If m_view Is Nothing Then Return Nothing
+            If mParentEntity IsNot Nothing OrElse m_view Is Nothing Then Return mParentEntity
             Return m_view.Owner
         End Get
+        Set(ByVal value As Object)
+            mParentEntity = value
+        End Set
     End Property
+    Private mParentEntity As Object
 
     ''' <summary>Key of the owning record (the owner's key unless set).</summary>
     Protected Property OwnerID() As Object
         Get
-            If mOwnerID Is Nothing AndAlso ParentEntity IsNot Nothing Then Return ParentEntity.PrimaryKey
+            If mOwnerID Is Nothing AndAlso TypeOf ParentEntity Is BaseEntity Then Return CType(ParentEntity, BaseEntity).PrimaryKey
             Return mOwnerID
         End Get
         Set(ByVal value As Object)

@@ -9,6 +9,11 @@ Public MustInherit Class BaseMasterView
     ''' These overloads mirror BaseView's constructors that take no owner entity, so a master
     ''' view is never given an owner.
     ''' </summary>
+    ''' <summary>A master view whose table and query come from the derived view.</summary>
+    Public Sub New()
+        MyBase.New("", "")
+    End Sub
+
     Public Sub New(ByVal sTableName As String, _
                    ByVal sPrimaryKeyFieldName As String, _
                    ByVal bLoadAllData As Boolean)
