@@ -29,6 +29,13 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
         End Get
     End Property
 
+    ''' <summary>The view the record belongs to (same as m_view).</summary>
+    Protected ReadOnly Property BaseView() As BaseView
+        Get
+            Return m_view
+        End Get
+    End Property
+
     Public ReadOnly Property View() As IBaseView
         Get
             Return m_view
@@ -106,6 +113,163 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
         mEntityHasChanged = True
     End Sub
 
+    ''' <summary>
+    ''' Puts a record's values into its row: each public readable property of a simple type (text,
+    ''' number, date, flag, enumeration as its number) declared by the record's class goes to the
+    ''' column of the same name.
+    ''' </summary>
+    Protected Sub SaveEntity(ByVal entity As BaseEntity)
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.DeclaredOnly
+        For Each p As Reflection.PropertyInfo In entity.GetType().GetProperties(flags)
+            If Not p.CanRead OrElse p.GetIndexParameters().Length > 0 Then Continue For
+            Dim t As Type = p.PropertyType
+            If t.IsEnum Then
+                entity.SetColumnValue(p.Name, Convert.ToInt32(p.GetValue(entity, Nothing)))
+            ElseIf t.IsPrimitive OrElse t Is GetType(String) OrElse t Is GetType(Decimal) OrElse t Is GetType(Date) Then
+                entity.SetColumnValue(p.Name, p.GetValue(entity, Nothing))
+            End If
+        Next
+    End Sub
+
+    ''' <summary>The record's column values by name (read and written on its row).</summary>
+    Protected ReadOnly Property _dataCache() As ColumnValues
+        Get
+            Return New ColumnValues(Me)
+        End Get
+    End Property
+
+    ''' <summary>A record's column values by name: Item reads and writes the record's row.</summary>
+    Protected NotInheritable Class ColumnValues
+        Private ReadOnly mEntity As BaseEntity
+        Friend Sub New(ByVal entity As BaseEntity)
+            mEntity = entity
+        End Sub
+        Default Public Property Item(ByVal column As String) As Object
+            Get
+                Return mEntity.GetColumnValue(column)
+            End Get
+            Set(ByVal value As Object)
+                mEntity.SetColumnValue(column, value)
+            End Set
+        End Property
+
+        ''' <summary>A column of a section of the record (the section is the record's one row).</summary>
+        Default Public Property Item(ByVal section As Integer, ByVal column As Object) As Object
+            Get
+                Return mEntity.GetColumnValue(CStr(column))
+            End Get
+            Set(ByVal value As Object)
+                mEntity.SetColumnValue(CStr(column), value)
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>The section of the record's own columns, for mData and SetValueToCell.</summary>
+    Protected Const colBaseMetaData As Integer = 0
+
+    ''' <summary>The record's column values by section and name.</summary>
+    Protected ReadOnly Property mData() As ColumnValues
+        Get
+            Return New ColumnValues(Me)
+        End Get
+    End Property
+
+    Protected Sub SetValueToCell(ByVal section As Integer, ByVal column As Object, ByVal value As Object)
+        SetColumnValue(CStr(column), value)
+    End Sub
+
+    Private mException As Exception
+    Private mErrorMessages As New ArrayList
+    Private mOwnerID As Object
+
+    ''' <summary>Why the record could not be validated or saved (its error messages).</summary>
+    Protected Property Exception() As Exception
+        Get
+            If mException Is Nothing Then
+                Dim text As String = "The record is not valid."
+                If ErrorMessages IsNot Nothing AndAlso ErrorMessages.Count > 0 Then text = String.Join(Environment.NewLine, ErrorMessages.ToArray().Select(Function(m) CStr(m)))
+                Return New Exception(text)
+            End If
+            Return mException
+        End Get
+        Set(ByVal value As Exception)
+            mException = value
+        End Set
+    End Property
+
+    ''' <summary>The record's key (its primary key column).</summary>
+    Public Function GetEntityId() As Integer
+        Return PrimaryKey
+    End Function
+
+    Protected Function GetFieldValue(ByVal column As String, Optional ByVal defaultValue As Object = Nothing) As Object
+        Return GetColumnValue(column, defaultValue)
+    End Function
+
+    ''' <summary>True until the record's row is in the database.</summary>
+    Public ReadOnly Property IsNew() As Boolean
+        Get
+            Return m_row Is Nothing OrElse m_row.RowState = DataRowState.Added OrElse m_row.RowState = DataRowState.Detached
+        End Get
+    End Property
+
+    ''' <summary>The record that owns this one (the owner of its view).</summary>
+    Protected Property ParentEntity() As Object
+        Get
+            If mParentEntity IsNot Nothing OrElse m_view Is Nothing Then Return mParentEntity
+            Return m_view.Owner
+        End Get
+        Set(ByVal value As Object)
+            mParentEntity = value
+        End Set
+    End Property
+    Private mParentEntity As Object
+
+    ''' <summary>Key of the owning record (the owner's key unless set).</summary>
+    Protected Property OwnerID() As Object
+        Get
+            If mOwnerID Is Nothing AndAlso TypeOf ParentEntity Is BaseEntity Then Return CType(ParentEntity, BaseEntity).PrimaryKey
+            Return mOwnerID
+        End Get
+        Set(ByVal value As Object)
+            mOwnerID = value
+        End Set
+    End Property
+
+    ''' <summary>Opens a transaction scope for the record's save (closed by DBCommit or DBRollback).</summary>
+    Protected Sub DBStart()
+        MasterTransaction.BeginScope()
+    End Sub
+
+    Protected Sub DBCommit()
+        MasterTransaction.CommitScope()
+        MasterTransaction.EndScope()
+    End Sub
+
+    ''' <summary>Rolls the save back and reports the failure.</summary>
+    Protected Sub DBRollback(ByVal ex As Exception)
+        MasterTransaction.RollbackScope()
+        MasterTransaction.EndScope()
+        Throw ex
+    End Sub
+
+    ''' <summary>Opens a transaction scope (closed by EndTransaction).</summary>
+    Protected Sub BeginTransaction()
+        MasterTransaction.BeginScope()
+    End Sub
+
+    Protected Sub CommitTransaction()
+        MasterTransaction.CommitScope()
+    End Sub
+
+    Protected Sub RollbackTransaction()
+        MasterTransaction.RollbackScope()
+    End Sub
+
+    Protected Sub EndTransaction()
+        MasterTransaction.EndScope()
+    End Sub
+
     Protected Function FieldValue(ByVal column As String) As Object
         Return GetColumnValue(column)
     End Function
@@ -145,10 +309,10 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
 
     Public Overridable Property ErrorMessages() As System.Collections.ArrayList Implements IBaseEntity.ErrorMessages
         Get
-            Return Nothing
+            Return mErrorMessages
         End Get
         Set(ByVal Value As System.Collections.ArrayList)
-
+            mErrorMessages = Value
         End Set
     End Property
 
@@ -187,7 +351,9 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
 
     Public Overridable ReadOnly Property PrimaryKey() As Integer Implements IBaseEntity.PrimaryKey
         Get
-            Return Nothing
+            If m_view Is Nothing OrElse String.IsNullOrEmpty(m_view.PrimaryKeyFieldName) Then Return 0
+            Dim key As Object = GetColumnValue(m_view.PrimaryKeyFieldName, 0)
+            Return If(IsNumeric(key), CInt(key), 0)
         End Get
     End Property
 
@@ -197,12 +363,13 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
         End Get
     End Property
 
-    Public Property UDF(ByVal name As String) As Object Implements IBaseEntity.UDF
+    ''' <summary>A column of the record's row by name (user-defined fields are columns too).</summary>
+    Default Public Property UDF(ByVal name As String) As Object Implements IBaseEntity.UDF
         Get
-            Return Nothing
+            Return GetColumnValue(name)
         End Get
         Set(ByVal value As Object)
-
+            SetColumnValue(name, value)
         End Set
     End Property
 #End Region

@@ -9,6 +9,11 @@ Public MustInherit Class BaseMasterView
     ''' These overloads mirror BaseView's constructors that take no owner entity, so a master
     ''' view is never given an owner.
     ''' </summary>
+    ''' <summary>A master view whose table and query come from the derived view.</summary>
+    Public Sub New()
+        MyBase.New("", "")
+    End Sub
+
     Public Sub New(ByVal sTableName As String, _
                    ByVal sPrimaryKeyFieldName As String, _
                    ByVal bLoadAllData As Boolean)
@@ -69,10 +74,25 @@ Public MustInherit Class BaseMasterView
 #Region " Public Methods "
 
     Public Function GetDataRowByRemoteID(ByVal remoteID As String) As DataRow Implements IBaseMasterView.GetDataRowByRemoteID
-
+        If remoteID Is Nothing OrElse Not DataTable.Columns.Contains("RemoteID") Then Return Nothing
+        For Each r As DataRow In DataTable.Rows
+            If r.RowState <> DataRowState.Deleted AndAlso CStr(If(IsDBNull(r("RemoteID")), "", r("RemoteID"))) = remoteID Then Return r
+        Next
+        Return Nothing
     End Function
-    Public Overridable Function GetByRemoteID(ByVal remoteID As String) As IBaseEntity Implements IBaseMasterView.GetByRemoteID
 
+    Protected Function BaseGetByRemoteID(ByVal remoteID As String) As IBaseEntity
+        Return GetByRemoteID(remoteID)
+    End Function
+
+    ''' <summary>The record whose key column holds remoteID.</summary>
+    Protected Overloads Function GetByRemoteID(ByVal remoteID As String, ByVal sTableName As String, ByVal sKeyFieldName As String, Optional ByVal sQuery As String = Nothing, Optional ByVal entityType As Type = Nothing) As IBaseEntity
+        If Not String.IsNullOrEmpty(sQuery) AndAlso Not IsLoaded Then DataTable = GetDataTable(sQuery) : IsLoaded = True
+        Return GetEntity(GetDataRowByPrimaryKey(remoteID))
+    End Function
+
+    Public Overridable Overloads Function GetByRemoteID(ByVal remoteID As String) As IBaseEntity Implements IBaseMasterView.GetByRemoteID
+        Return GetEntity(GetDataRowByRemoteID(remoteID))
     End Function
 
     ''' <summary>

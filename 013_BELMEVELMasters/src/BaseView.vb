@@ -102,6 +102,46 @@ Public MustInherit Class BaseView
         End Get
     End Property
 
+    ''' <summary>Loads the view's rows when they are not loaded yet.</summary>
+    Protected Sub init()
+        If m_dataTable Is Nothing Then LoadView()
+    End Sub
+
+    ''' <summary>
+    ''' The record whose key is id, the view's rows read by sQuery when given (the table and key
+    ''' column name the view's own).
+    ''' </summary>
+    Protected Function GetByPrimaryKey(ByVal id As Integer, ByVal sTableName As String, ByVal sKeyFieldName As String, Optional ByVal sQuery As String = Nothing, Optional ByVal entityType As Type = Nothing) As IBaseEntity
+        If Not String.IsNullOrEmpty(sQuery) AndAlso Not IsLoaded Then DataTable = GetDataTable(sQuery) : IsLoaded = True
+        Return GetEntity(GetDataRowByPrimaryKey(id))
+    End Function
+
+
+    ''' <summary>A new record of the view (same as BaseCreate).</summary>
+    Protected Function CreateEntity() As IBaseEntity
+        Return BaseCreate()
+    End Function
+
+    ''' <summary>The filter the view's rows are read with (setting it reloads them when loaded).</summary>
+    Public Property Filter() As String
+        Get
+            Return m_filter
+        End Get
+        Set(ByVal value As String)
+            m_filter = value
+            If m_dataTable IsNot Nothing Then LoadView()
+        End Set
+    End Property
+
+    Protected Function BaseGetEntityFromDataRow(ByVal row As DataRow) As IBaseEntity
+        Return GetEntity(row)
+    End Function
+
+    ''' <summary>The view's rows as XML.</summary>
+    Public Function GetXML() As String
+        Return BaseGetXML()
+    End Function
+
     ''' <summary>A new record of the view, on a new row.</summary>
     Protected Function BaseCreate() As IBaseEntity
         Dim entity As IBaseEntity = GetEntityFromDataRow(CreateRow())
@@ -128,14 +168,26 @@ Public MustInherit Class BaseView
         Dim row As DataRow = CType(entity, BaseEntity).Row
         If row Is Nothing Then Return
         If row.RowState = DataRowState.Detached Then DataTable.Rows.Add(row)
-        Using cn As New SqlClient.SqlConnection(SqlClientConnectionString(GetDatabase()))
+        Dim cn As SqlClient.SqlConnection = MasterTransaction.Connection
+        Dim own As Boolean = cn Is Nothing
+        If own Then cn = New SqlClient.SqlConnection(SqlClientConnectionString(GetDatabase()))
+        Try
             Using da As New SqlClient.SqlDataAdapter(GetSchemaQuery(), cn)
+                da.SelectCommand.Transaction = MasterTransaction.Transaction
                 Using cb As New SqlClient.SqlCommandBuilder(da)
                     cb.QuotePrefix = "[" : cb.QuoteSuffix = "]"
+                    da.InsertCommand = cb.GetInsertCommand()
+                    da.UpdateCommand = cb.GetUpdateCommand()
+                    da.DeleteCommand = cb.GetDeleteCommand()
+                    For Each cmd As SqlClient.SqlCommand In New SqlClient.SqlCommand() {da.InsertCommand, da.UpdateCommand, da.DeleteCommand}
+                        cmd.Transaction = MasterTransaction.Transaction
+                    Next
                     da.Update(New DataRow() {row})
                 End Using
             End Using
-        End Using
+        Finally
+            If own Then cn.Dispose()
+        End Try
         If Not ChildList.Contains(entity) Then ChildList.Add(entity)
     End Sub
 
