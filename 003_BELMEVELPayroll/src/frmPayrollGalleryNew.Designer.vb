@@ -20,7 +20,7 @@ Partial Class frmPayrollGalleryNew
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmPayrollGalleryNew))
         Me.tListMain = New DevExpress.XtraTreeList.TreeList
         Me.TreeListColumn1 = New DevExpress.XtraTreeList.Columns.TreeListColumn
-        Me.grd = New GroupControl
+        Me.grd = New DevExpress.XtraEditors.GroupControl
         Me.pnlFill = New DevExpress.XtraEditors.PanelControl
         Me.PanelControl1 = New DevExpress.XtraEditors.PanelControl
         Me.PanelControl2 = New DevExpress.XtraEditors.PanelControl
@@ -148,7 +148,7 @@ Partial Class frmPayrollGalleryNew
     End Sub
     Friend WithEvents tListMain As DevExpress.XtraTreeList.TreeList
     Friend WithEvents TreeListColumn1 As DevExpress.XtraTreeList.Columns.TreeListColumn
-    Friend WithEvents grd As GroupControl
+    Friend WithEvents grd As DevExpress.XtraEditors.GroupControl
     Friend WithEvents pnlFill As DevExpress.XtraEditors.PanelControl
     Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
     Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
