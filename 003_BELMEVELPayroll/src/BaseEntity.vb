@@ -51,6 +51,12 @@ Public MustInherit Class BaseEntity
 
     Private _isSaving As Boolean
 
+    ''' <summary>
+    ''' True once a property has been changed through AssignPropertyValue; Save does nothing
+    ''' while it is False.
+    ''' </summary>
+    Protected bDirty As Boolean
+
 #End Region
 
 #Region " Properties "
@@ -151,6 +157,15 @@ Public MustInherit Class BaseEntity
 
     Protected Sub LoadSingleRowFromDatabase(ByVal iPrimaryKey As Integer)
 
+    End Sub
+
+    ''' <summary>
+    ''' Stores a property's new value in its field and marks the entity dirty when it changed.
+    ''' </summary>
+    Protected Sub AssignPropertyValue(Of T)(ByRef field As T, ByVal value As T)
+        If Object.Equals(field, value) Then Exit Sub
+        field = value
+        bDirty = True
     End Sub
 
 #End Region

@@ -31,6 +31,56 @@ Partial Public Class Employee
     End Sub
 #Region "Private Variables"
     Private m_colClassRelation As IEmployeeClassRelationView
+    Private m_view As IEmployeeView
+    Private m_LedgerID As Integer
+    Private m_strRemoteID As String
+    Private m_AlterID As Integer
+    Private m_strAccountNo As String
+    Private m_bDirty As Boolean
+    Private m_strAddress As String
+    Private m_strBankName As String
+    Private m_BasicSalary As Decimal
+    Private m_BirthDate As Date
+    Private m_eBloodGroup As eBloodGroup
+    Private m_strBranch As String
+    Private m_ConfirmationDate As Date
+    Private m_ContractExpiryDate As Date
+    Private m_ContractStartDate As Date
+    Private m_strCountryOfIssue As String
+    Private m_strEMailID As String
+    Private m_strEmpNo As String
+    Private m_strESICNo As String
+    Private m_strGIRNo As String
+    Private m_bIsActive As Boolean
+    Private m_JoiningDate As Date
+    Private m_LeftDate As Date
+    Private m_eMaritalStatus As eMaritalStatus
+    Private m_eModeOfPayment As eModeOfPayment
+    Private m_iNoOfChildren As Integer
+    Private m_strPANNo As String
+    Private m_PassportExpiryDate As Date
+    Private m_strPassportNumber As String
+    Private m_ePayment As ePaymentType
+    Private m_strPermanentAddress As String
+    Private m_strPFOrEPFNo As String
+    Private m_strPhoneNo As String
+    Private m_strPhotoPath As String
+    Private m_strRemark As String
+    Private m_RetirementDate As Date
+    Private m_eGender As eGender
+    Private m_iShiftID As Integer
+    Private m_VisaExpiryDate As Date
+    Private m_strVisaNumber As String
+    Private m_iWeeklyOffRotatePeriod As Integer
+    Private m_strWorkPermitNumber As String
+    Private m_eWorkStatus As eWorkStatus
+    Private m_bIsConfirmed As Boolean
+    Private m_Grade As IGrade
+    Private m_PayRollCategory As IPayRollCategory
+    Private m_Department As IDepartment
+    Private m_Designation As IDesignation
+    Private m_Location As ILocation
+    Private m_WeeklyOffDay As IWeeklyOff
 #End Region
 #Region "IDisposable Implementation"
     ''' <summary>

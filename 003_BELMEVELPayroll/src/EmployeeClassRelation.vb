@@ -22,6 +22,15 @@ Partial Public Class EmployeeClassRelation
     End Sub
 
 
+#Region "Private Variables"
+    Private m_view As IEmployeeClassRelationView
+    Private m_bDirty As Boolean
+    Private m_iID As Integer
+    Private m_ApplyFrom As Date
+    Private m_BasicSalary As Decimal
+    Private m_EmployeeClassDetails As IEmployeeClassDetails
+#End Region
+
 #Region "IDisposable Implementation"
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
 
