@@ -9,6 +9,9 @@ Public Class BaseCustomizeControl
     ''' <summary>Design-time scaling the page designers set; kept as given.</summary>
     Public Property AutoScaleDimensions() As SizeF
 
+    ''' <summary>The report grid the page's settings apply to (given by the dialog).</summary>
+    Public Property ChildGridControl() As DevExpress.XtraGrid.GridControl
+
     ''' <summary>True when the page's entries may be applied; pages that check their entries override it.</summary>
     Public Overridable Function IsPageValid() As Boolean
         Return True

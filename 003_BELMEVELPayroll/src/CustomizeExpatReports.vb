@@ -56,23 +56,23 @@ Class CustomizeExpatReports
     ''' </summary>
     Public Sub UpdateControls(ByVal prop As Object) Implements IReportCustomizeDialog.UpdateControls
         FillCombo()
-        chkEmpNo.Checked = Me.DisplayOptions.bEmployeeCode
-        chkEmailID.Checked = Me.DisplayOptions.bShowBirthdayList
-        chkAllEmployees.Checked = Me.DisplayOptions.bShowExpiredPassport
-        chkDeactivatedEmployees.Checked = Me.DisplayOptions.bShowDeactivatedEmployee
-        chkExpiryInDays.Checked = Me.DisplayOptions.bExpiryInNextndays
-        txtExpiryInNextnDays.Text = Me.DisplayOptions.iExpiryInNextndays
-        cmbSortingMethod.SelectedItem = Me.DisplayOptions.eSortingMethod
+        chkEmpNo.Checked = Me.DisplayOptions.ShowEmployeeNumber
+        chkEmailID.Checked = Me.DisplayOptions.ShowEmployeeEmailID
+        chkAllEmployees.Checked = Me.DisplayOptions.ShowAllEmployees
+        chkDeactivatedEmployees.Checked = Me.DisplayOptions.ShowDeactivatedEmployees
+        chkExpiryInDays.Checked = Me.DisplayOptions.ShowExpiryInDays
+        txtExpiryInNextnDays.Text = Me.DisplayOptions.ExpiryInNextnDays
+        cmbSortingMethod.SelectedItem = Me.DisplayOptions.SortingMethod
     End Sub
 
     Public Sub UpdateReportParameters() Implements IReportCustomizeDialog.UpdateReportParameters
-        DisplayOptions.bEmployeeCode = chkEmpNo.Checked
-        DisplayOptions.bShowBirthdayList = chkEmailID.Checked
-        DisplayOptions.bShowExpiredPassport = chkAllEmployees.Checked
-        DisplayOptions.bShowDeactivatedEmployee = chkDeactivatedEmployees.Checked
-        DisplayOptions.bExpiryInNextndays = chkExpiryInDays.Checked
-        DisplayOptions.iExpiryInNextndays = txtExpiryInNextnDays.Text
-        DisplayOptions.eSortingMethod = cmbSortingMethod.SelectedItem
+        DisplayOptions.ShowEmployeeNumber = chkEmpNo.Checked
+        DisplayOptions.ShowEmployeeEmailID = chkEmailID.Checked
+        DisplayOptions.ShowAllEmployees = chkAllEmployees.Checked
+        DisplayOptions.ShowDeactivatedEmployees = chkDeactivatedEmployees.Checked
+        DisplayOptions.ShowExpiryInDays = chkExpiryInDays.Checked
+        DisplayOptions.ExpiryInNextnDays = txtExpiryInNextnDays.Text
+        DisplayOptions.SortingMethod = cmbSortingMethod.SelectedItem
     End Sub
 
 #End Region
@@ -85,15 +85,15 @@ Class CustomizeExpatReports
     ''' </summary>
     Private Sub FillCombo()
         cmbSortingMethod.Properties.Items.Clear()
-        cmbSortingMethod.Properties.Items.Add(ESortingMethod.ExpiryDate)
-        cmbSortingMethod.Properties.Items.Add(ESortingMethod.Name)
-        cmbSortingMethod.Properties.Items.Add(ESortingMethod.EmployeeCode)
-        cmbSortingMethod.Properties.Items.Add(ESortingMethod.Location)
+        cmbSortingMethod.Properties.Items.Add(eSortingMethodForExpatReports.ExpiryDate)
+        cmbSortingMethod.Properties.Items.Add(eSortingMethodForExpatReports.Name)
+        cmbSortingMethod.Properties.Items.Add(eSortingMethodForExpatReports.EmployeeCode)
+        cmbSortingMethod.Properties.Items.Add(eSortingMethodForExpatReports.Location)
     End Sub
 
     ''' <summary>
     ''' Ticking passport holders disables the whole expiry panel. The expiry checkbox keeps its
-    ''' value, so bExpiryInNextndays is still saved.
+    ''' value, so ShowExpiryInDays is still saved.
     ''' </summary>
     Private Sub chkAllEmployees_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAllEmployees.CheckedChanged
         If chkAllEmployees.Checked Then

@@ -49,17 +49,17 @@ Class CustomizeGratuitySummary
 
         ' The prop argument is ignored; values come from the displayOptions set in the
         ' constructor.
-        chkEmpNo.Checked = Me.displayOptions.bEmpNo
-        chkDateOfBirth.Checked = displayOptions.bDateOfBirth
-        chkNewJoinees.Checked = displayOptions.bNewJoinee
-        chkDeactivatedEmps.Checked = displayOptions.bDeactivatedEmployee
+        chkEmpNo.Checked = Me.displayOptions.ShowEmployeeNumber
+        chkDateOfBirth.Checked = displayOptions.ShowDateOfBirth
+        chkNewJoinees.Checked = displayOptions.ShowNewJoineesOnly
+        chkDeactivatedEmps.Checked = displayOptions.ShowDeactivatedEmployees
     End Sub
 
     Public Sub UpdateReportParameters() Implements IReportCustomizeDialog.UpdateReportParameters
-        displayOptions.bEmpNo = chkEmpNo.Checked
-        displayOptions.bDateOfBirth = chkDateOfBirth.Checked
-        displayOptions.bNewJoinee = chkNewJoinees.Checked
-        displayOptions.bDeactivatedEmployee = chkDeactivatedEmps.Checked
+        displayOptions.ShowEmployeeNumber = chkEmpNo.Checked
+        displayOptions.ShowDateOfBirth = chkDateOfBirth.Checked
+        displayOptions.ShowNewJoineesOnly = chkNewJoinees.Checked
+        displayOptions.ShowDeactivatedEmployees = chkDeactivatedEmps.Checked
 
     End Sub
 #End Region

@@ -39,7 +39,7 @@ Friend Class CustomizePaymentAdvice
         Me.displayOptions = CType(prop, ParamPaymentAdvice)
 
         With displayOptions
-            Infra.IfValue(.CurrencySymbol, Me.txtPrintFrom.Text)
+            Infra.IfValue(.PrintFrom, Me.txtPrintFrom.Text)
 
         End With
 

@@ -32,11 +32,11 @@ Friend Class CustomizePaysheet
         ' member read in the With block.
         Me.displayOptions = CType(prop, ParamPaysheet)
         With displayOptions
-            IfValue(.NetAmount, Me.chkNetAmountColumn.Checked)
-            IfValue(.ZeroEntries, Me.chkZeroEntries.Checked)
-            IfValue(.IncludeGroups, Me.chkIncludeGroups.Checked)
-            IfValue(.GroupTotal, chkGroupTotal.Checked)
-            IfValue(.GrandTotal, chkGrandTotal.Checked)
+            IfValue(.ShowNetAmount, Me.chkNetAmountColumn.Checked)
+            IfValue(.RemoveZeroEntries, Me.chkZeroEntries.Checked)
+            IfValue(.IncludeEmployeeGroup, Me.chkIncludeGroups.Checked)
+            IfValue(.ShowGroupTotal, chkGroupTotal.Checked)
+            IfValue(.ShowGrandTotal, chkGrandTotal.Checked)
 
             ' Runs after the IfValue calls, so the enabled state follows the include-groups box as
             ' it stands then.

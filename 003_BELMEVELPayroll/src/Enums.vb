@@ -97,9 +97,10 @@ Public Module Enums
 
     Public Enum eSortingMethodForExpatReports
         [Default]
-        EmployeeCode
-        EmployeeName
         ExpiryDate
+        Name
+        EmployeeCode
+        Location
     End Enum
 
     ''' <summary>Whom an attendance mark applies to.</summary>
