@@ -1,8 +1,9 @@
-// Stand-in for Syncfusion.XlsIO.IApplication (Syncfusion XlsIO, not served): named by the Excel report
-// engine, which calls none of its members.
+// Stand-in for Syncfusion.XlsIO.IApplication (Syncfusion XlsIO, not served): the spreadsheet
+// application and its workbooks.
 namespace Syncfusion.XlsIO
 {
     public interface IApplication
     {
+        IWorkbooks Workbooks { get; }
     }
 }

@@ -1,9 +1,15 @@
-// Stand-in for Syncfusion.XlsIO.IWorksheet (Syncfusion XlsIO is not served): a worksheet, as far
-// as the grid export names it.
+// Stand-in for Syncfusion.XlsIO.IWorksheet (Syncfusion XlsIO, not served): a worksheet; Range
+// reaches its cells by address ("A1", "A1:G13"), UsedRange covers the cells written.
 namespace Syncfusion.XlsIO
 {
     public interface IWorksheet
     {
         string Name { get; set; }
+
+        IRange Range { get; }
+
+        IRange UsedRange { get; }
+
+        void Activate();
     }
 }
