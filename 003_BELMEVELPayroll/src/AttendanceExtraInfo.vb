@@ -30,6 +30,11 @@ Friend Class AttendanceExtraInfo
     Public EmpName As String
     Public HtLeaveCount As Hashtable
     Public IsWeeklyOff As Boolean
+    Public DayIsHoliday As Boolean
+    Public Weekday As DayOfWeek
+    Public ProductID As Integer
+    Public UnitsProduced As Decimal
+    Public CustomerID As Integer
 
     ''' <summary>
     ''' = and &lt;&gt; compare references, not fields: two instances with identical values are

@@ -804,4 +804,25 @@ Partial Public Class Employee
 
     End Function
 
+
+    Private m_extraInfo As New Dictionary(Of String, Object)
+
+    Public ReadOnly Property ID() As Integer Implements IEmployee.ID
+        Get
+            Return PrimaryKey
+        End Get
+    End Property
+
+    Public Sub SetExtraInfo(ByVal key As String, ByVal value As Object) Implements IEmployee.SetExtraInfo
+        m_extraInfo(key) = value
+    End Sub
+
+    ''' <summary>
+    ''' Nothing when no value was set under the key.
+    ''' </summary>
+    Public Function GetExtraInfo(ByVal key As String) As Object Implements IEmployee.GetExtraInfo
+        Dim value As Object = Nothing
+        m_extraInfo.TryGetValue(key, value)
+        Return value
+    End Function
 End Class

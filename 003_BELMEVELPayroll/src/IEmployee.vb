@@ -116,6 +116,15 @@ Public Interface IEmployee
     ''' </summary>
     Sub SaveAs(ByVal newName As String, ByVal newEmpNo As String)
     ReadOnly Property View() As IEmployeeView
+    ''' <summary>
+    ''' The employee's key (its primary key).
+    ''' </summary>
+    ReadOnly Property ID() As Integer
+    ''' <summary>
+    ''' Extra values screens keep on an employee while they work with it, by key.
+    ''' </summary>
+    Sub SetExtraInfo(ByVal key As String, ByVal value As Object)
+    Function GetExtraInfo(ByVal key As String) As Object
 
 #End Region
 

@@ -9,4 +9,9 @@ Public Interface IPivotReport
 
     Property Options() As IReportOptions
 
+    Function GetFormName() As String
+    Function GetRptFromDate() As Date
+    Function GetRptToDate() As Date
+    Sub UpdateData(ByVal pivotGridControl As Object, ByVal fromDate As Date, ByVal toDate As Date)
+
 End Interface

@@ -12,4 +12,13 @@ Public Interface ISmartReport
     Property Options() As ParamPaymentAdvice
     Sub FinalizeData()
 
+    ReadOnly Property ReportName() As String
+    ReadOnly Property AllowDesign() As Boolean
+    Function GetReportDataset() As DataSet
+    Sub PrintPaySheet(ByVal id As Object)
+    Sub Customize()
+    ReadOnly Property PrintingSystem() As DevExpress.XtraPrinting.PrintingSystem
+    ReadOnly Property Parameters() As DevExpress.XtraReports.Parameters.ParameterCollection
+    Sub CreateDocument()
+
 End Interface
