@@ -124,6 +124,33 @@ Public Class frmPayrollFeatures
 
     End Sub
 
+    ''' <summary>
+    ''' Shows the settings saved last (SaveData adds a row on every save, so the newest row
+    ''' holds them); with none saved the controls keep their defaults.
+    ''' </summary>
+    Private Sub LoadPayrollSettings()
+
+        Dim cmd As IDbCommand = GetCommand()
+
+        Try
+            Call ConnectToDatabase()
+            cmd.CommandText = "SELECT fldCompanyName, fldDoPF, fldTimeStart, fldTimeFormat FROM tblPayrollFeatures ORDER BY fldCreatedDate DESC"
+            Using reader As IDataReader = cmd.ExecuteReader()
+                If reader.Read() Then
+                    txtCompanyName.Text = CStr(reader(0))
+                    chkPF.Checked = CBool(reader(1))
+                    dtStartTime.Value = Date.Today.Add(CDate(reader(2)).TimeOfDay)
+                    cmdTimeFormat.SelectedItem = CStr(reader(3))
+                End If
+            End Using
+
+        Finally
+            DisposeObjects(cmd)
+            CloseConnection()
+        End Try
+
+    End Sub
+
     Private Sub UpdateData()
 
         Dim cmd As IDbCommand = GetCommand()
