@@ -117,6 +117,13 @@ Imports DevExpress.XtraGrid.Views.Grid
 
     End Sub
 
+    ''' <summary>
+    ''' Lays the grid out as the report's default view (the report arranges its fields).
+    ''' </summary>
+    Private Sub BuildPivotGridLayout()
+        Me.pvtReport.LayoutData(Me.PivotGrd, DEFAULT_PIVOT)
+    End Sub
+
     Private Sub LoadViews()
         Me.cboViews.BindField = COLNAME_PYR_VIEWSID
         Me.cboViews.BindDataMember = DS_NAME_PY_REPORT_VIEWS
