@@ -61,7 +61,7 @@ Friend Class BaseSmartReport
         If cboViews.SelectedItem Is Nothing Then Exit Sub
 
         Me.rpt = GrabReport(cboViews.SelectedItem.ToString)
-        strPathOnly = GetFolderPath_BAK()
+        strPathOnly = GetFolderPath()
         strFilePath = strPathOnly + "\Views\" + report.ReportName + "_" + CStr(cboViews.SelectedItem) + ".repx"
 
         DesignerForm.OpenReport(Me.rpt)
@@ -112,7 +112,7 @@ Friend Class BaseSmartReport
         Dim strArrFiles() As String
         Dim strArr() As String
 
-        strPath = GetFolderPath_BAK()
+        strPath = GetFolderPath()
         strPath = strPath + "\Views\"
         ' GetFiles throws if the Views folder does not exist.
         strArrFiles = System.IO.Directory.GetFiles(strPath)
@@ -130,6 +130,13 @@ Friend Class BaseSmartReport
 
         btnDesigner.Visible = report.AllowDesign
     End Sub
+
+    ''' <summary>
+    ''' The report shown for a saved view (the view's layout file is the one ShowDesigner saves).
+    ''' </summary>
+    Private Function GrabReport(ByVal viewName As String) As DevExpress.XtraReports.UI.XtraReport
+        Return Me.report.GetReport()
+    End Function
     Private Function GetFolderPath() As String
         Return System.AppDomain.CurrentDomain.BaseDirectory
     End Function
