@@ -43,6 +43,11 @@ Public MustInherit Class BaseChildView
 
 #End Region
 
+    ''' <summary>
+    ''' The entity whose child rows this view holds (set by the child views).
+    ''' </summary>
+    Protected m_OwnerEntity As BaseEntity
+
 #Region " Methods "
 
     ''' <summary>

@@ -156,6 +156,13 @@
     Public Function GetDataRowByPrimaryKey(ByVal ID As Object) As DataRow Implements IBaseView.GetDataRowByPrimaryKey
     End Function
 
+    ''' <summary>
+    ''' The row with the given primary key, or Nothing.
+    ''' </summary>
+    Protected Function GetDataRow(ByVal id As Object) As DataRow
+        Return GetDataRowByPrimaryKey(id)
+    End Function
+
 
     Public Overridable Function Contains(ByVal id As Object) As Boolean Implements IBaseView.Contains
     End Function
