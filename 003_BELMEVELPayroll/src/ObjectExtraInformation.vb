@@ -43,6 +43,9 @@ Friend Class ObjectExtraInformation
     Private mXSLFileName As String
     Private xslCT As XslCompiledTransform
 
+    ''' <summary>Colours the designer gives the panel; looks only, kept as given.</summary>
+    Public ReadOnly Property Appearance() As New DevExpress.Utils.AppearanceObject
+
     Public ReadOnly Property Items() As List(Of XtraItem)
         Get
             If mItems Is Nothing Then mItems = New List(Of XtraItem)

@@ -26,5 +26,7 @@ namespace DevExpress.XtraGrid
         }
 
         public ViewRepositoryCollection ViewCollection { get { return viewCollection; } }
+
+        public ViewRepositoryCollection Views { get { return viewCollection; } }
     }
 }

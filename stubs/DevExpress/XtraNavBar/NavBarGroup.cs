@@ -21,6 +21,8 @@ namespace DevExpress.XtraNavBar
 
         public int GroupClientHeight { get; set; }
 
+        public int SmallImageIndex { get; set; }
+
         public NavLinkCollection ItemLinks
         {
             get { return itemLinks; }

@@ -24,6 +24,12 @@ namespace DevExpress.XtraPrinting
             if (container != null) container.Add(this);
         }
 
+        /// <summary>The page margins (hundredths of an inch) of the document.</summary>
+        public Margins PageMargins
+        {
+            get { return document.DefaultPageSettings.Margins; }
+        }
+
         public PrintDocument Document
         {
             get { return document; }

@@ -33,6 +33,13 @@ namespace DevExpress.XtraGrid.Columns
             set { Column.Visible = value; }
         }
 
+        /// <summary>The type of values code supplies for an unbound column (kept on the column's Tag).</summary>
+        public DevExpress.Data.UnboundColumnType UnboundType
+        {
+            get { return Column.Tag is DevExpress.Data.UnboundColumnType ? (DevExpress.Data.UnboundColumnType)Column.Tag : DevExpress.Data.UnboundColumnType.Bound; }
+            set { Column.Tag = value; }
+        }
+
         public int Width
         {
             get { return Column.Width; }
