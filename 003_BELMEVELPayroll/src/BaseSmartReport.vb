@@ -80,7 +80,7 @@ Friend Class BaseSmartReport
             PrintControl1.PrintingSystem = rpt.PrintingSystem
 
             ' Perform other operations.
-            rpt.Parameters("pAsOnDate").Value = "12/31/2006 12:00:00 AM"
+            rpt.Parameters("pAsOnDate").Value = Date.Now
 
             ' Parameters are set before CreateDocument so the generated pages use them.
             rpt.CreateDocument()
