@@ -163,6 +163,12 @@
         Return GetDataRowByPrimaryKey(id)
     End Function
 
+    ''' <summary>
+    ''' The condition fragment ("Where (...) And ") a filtered view puts before its own
+    ''' condition; empty for an unfiltered view.
+    ''' </summary>
+    Protected Property Filter() As String = ""
+
 
     Public Overridable Function Contains(ByVal id As Object) As Boolean Implements IBaseView.Contains
     End Function
