@@ -40,7 +40,10 @@ namespace DevExpress.XtraPrinting
                 c.DrawToBitmap(bmp, new Rectangle(0, 0, c.Width, c.Height));
                 picture = bmp;
             }
-            PrintingSystem.Document.DefaultPageSettings.Margins = Margins;
+            PrintingSystem.PageMargins.Left = Margins.Left;
+            PrintingSystem.PageMargins.Right = Margins.Right;
+            PrintingSystem.PageMargins.Top = Margins.Top;
+            PrintingSystem.PageMargins.Bottom = Margins.Bottom;
             PrintingSystem.SetContent(graph, picture);
         }
 

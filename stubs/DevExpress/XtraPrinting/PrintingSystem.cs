@@ -13,10 +13,12 @@ namespace DevExpress.XtraPrinting
         private readonly PrintDocument document = new PrintDocument();
         private BrickGraphics header;
         private Image body;
+        private readonly Margins pageMargins = new Margins(100, 100, 100, 100);
 
         public PrintingSystem()
         {
             document.PrintPage += OnPrintPage;
+            document.BeginPrint += delegate { document.DefaultPageSettings.Margins = pageMargins; };
         }
 
         public PrintingSystem(IContainer container) : this()
@@ -27,7 +29,13 @@ namespace DevExpress.XtraPrinting
         /// <summary>The page margins (hundredths of an inch) of the document.</summary>
         public Margins PageMargins
         {
-            get { return document.DefaultPageSettings.Margins; }
+            get { return pageMargins; }
+        }
+
+        /// <summary>The page (Letter, hundredths of an inch) the preview shows.</summary>
+        internal Rectangle PageBounds
+        {
+            get { return new Rectangle(0, 0, 850, 1100); }
         }
 
         public PrintDocument Document
@@ -43,8 +51,15 @@ namespace DevExpress.XtraPrinting
 
         private void OnPrintPage(object sender, PrintPageEventArgs e)
         {
-            Graphics g = e.Graphics;
-            g.TranslateTransform(e.MarginBounds.Left, e.MarginBounds.Top);
+            RenderPage(e.Graphics, e.MarginBounds);
+            e.HasMorePages = false;
+        }
+
+        /// <summary>Draws the page inside the given margin bounds (printing and the preview use it).</summary>
+        internal void RenderPage(Graphics g, Rectangle marginBounds)
+        {
+            System.Drawing.Drawing2D.GraphicsState state = g.Save();
+            g.TranslateTransform(marginBounds.Left, marginBounds.Top);
             float y = 0;
             if (header != null)
             {
@@ -53,10 +68,10 @@ namespace DevExpress.XtraPrinting
             }
             if (body != null)
             {
-                float scale = System.Math.Min(1f, e.MarginBounds.Width / (float)body.Width);
+                float scale = System.Math.Min(1f, marginBounds.Width / (float)body.Width);
                 g.DrawImage(body, 0, y, body.Width * scale, body.Height * scale);
             }
-            e.HasMorePages = false;
+            g.Restore(state);
         }
     }
 }

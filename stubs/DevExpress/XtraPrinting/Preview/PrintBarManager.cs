@@ -44,12 +44,14 @@ namespace DevExpress.XtraPrinting.Preview
                 case PrintingCommand.ZoomTo200: pc.Zoom = 2.0; break;
                 case PrintingCommand.ZoomTo500: pc.Zoom = 5.0; break;
                 case PrintingCommand.ZoomToWhole:
-                case PrintingCommand.AutoSize: pc.AutoZoom = true; break;
-                case PrintingCommand.FirstPage: pc.StartPage = 0; break;
-                case PrintingCommand.PreviousPage: if (pc.StartPage > 0) pc.StartPage--; break;
-                case PrintingCommand.NextPage: pc.StartPage++; break;
+                case PrintingCommand.AutoSize: pc.AutoZoom = true; pc.InvalidatePreview(); break;
+                // The stand-in's document is a single page, so paging stays on it.
+                case PrintingCommand.FirstPage:
+                case PrintingCommand.PreviousPage:
+                case PrintingCommand.NextPage:
+                case PrintingCommand.LastPage: pc.StartPage = 0; break;
                 case PrintingCommand.ZoomToTwoPages:
-                case PrintingCommand.ShowFacingPages: pc.Columns = 2; break;
+                case PrintingCommand.ShowFacingPages: pc.Columns = 2; pc.InvalidatePreview(); break;
             }
         }
     }
