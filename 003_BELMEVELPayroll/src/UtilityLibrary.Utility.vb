@@ -11,9 +11,11 @@ Namespace Global.UtilityLibrary
 
         Private mConnection As SqlConnection
 
+        ''' <summary>The connection, pointed at the company open now whenever it is closed.</summary>
         Private Function Connection() As SqlConnection
-            If mConnection Is Nothing Then
-                mConnection = New SqlConnection(BELMEVEL.SqlClientConnectionString(BELMEVEL.GetDatabase()))
+            If mConnection Is Nothing Then mConnection = New SqlConnection
+            If mConnection.State = ConnectionState.Closed Then
+                mConnection.ConnectionString = BELMEVEL.SqlClientConnectionString(BELMEVEL.GetDatabase())
             End If
             Return mConnection
         End Function
