@@ -61,7 +61,7 @@ Friend Class BaseSmartReport
         If cboViews.SelectedItem Is Nothing Then Exit Sub
 
         Me.rpt = GrabReport(cboViews.SelectedItem.ToString)
-        strPathOnly = GetFolderPath_BAK()
+        strPathOnly = GetFolderPath()
         strFilePath = strPathOnly + "\Views\" + report.ReportName + "_" + CStr(cboViews.SelectedItem) + ".repx"
 
         DesignerForm.OpenReport(Me.rpt)
@@ -80,7 +80,7 @@ Friend Class BaseSmartReport
             PrintControl1.PrintingSystem = rpt.PrintingSystem
 
             ' Perform other operations.
-            rpt.Parameters("pAsOnDate").Value = "12/31/2006 12:00:00 AM"
+            rpt.Parameters("pAsOnDate").Value = Date.Now
 
             ' Parameters are set before CreateDocument so the generated pages use them.
             rpt.CreateDocument()
@@ -112,7 +112,7 @@ Friend Class BaseSmartReport
         Dim strArrFiles() As String
         Dim strArr() As String
 
-        strPath = GetFolderPath_BAK()
+        strPath = GetFolderPath()
         strPath = strPath + "\Views\"
         ' GetFiles throws if the Views folder does not exist.
         strArrFiles = System.IO.Directory.GetFiles(strPath)
@@ -130,6 +130,13 @@ Friend Class BaseSmartReport
 
         btnDesigner.Visible = report.AllowDesign
     End Sub
+
+    ''' <summary>
+    ''' The report shown for a saved view (the view's layout file is the one ShowDesigner saves).
+    ''' </summary>
+    Private Function GrabReport(ByVal viewName As String) As DevExpress.XtraReports.UI.XtraReport
+        Return Me.report.GetReport()
+    End Function
     Private Function GetFolderPath() As String
         Return System.AppDomain.CurrentDomain.BaseDirectory
     End Function

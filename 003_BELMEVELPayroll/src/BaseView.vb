@@ -156,6 +156,19 @@
     Public Function GetDataRowByPrimaryKey(ByVal ID As Object) As DataRow Implements IBaseView.GetDataRowByPrimaryKey
     End Function
 
+    ''' <summary>
+    ''' The row with the given primary key, or Nothing.
+    ''' </summary>
+    Protected Function GetDataRow(ByVal id As Object) As DataRow
+        Return GetDataRowByPrimaryKey(id)
+    End Function
+
+    ''' <summary>
+    ''' The condition fragment ("Where (...) And ") a filtered view puts before its own
+    ''' condition; empty for an unfiltered view.
+    ''' </summary>
+    Protected Property Filter() As String = ""
+
 
     Public Overridable Function Contains(ByVal id As Object) As Boolean Implements IBaseView.Contains
     End Function
