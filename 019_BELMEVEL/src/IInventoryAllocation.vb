@@ -67,4 +67,12 @@ Public Interface IInventoryAllocation
 
 #End Region
 
+    ReadOnly Property BatchAllocations() As IBatchAllocations
+    Sub ToStockItem()
+    Property StockDetailID() As Integer
+    Property Quantity() As Decimal
+    Property KeepNoStock() As Boolean
+    Property MeasurementUnit() As IMeasurementUnit
+    Property SerialNos() As List(Of ISerialNumber)
+    Property Taxclassification() As Integer
 End Interface
