@@ -35,7 +35,7 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
 
 #Region "Property with out Definition"
     ''' <summary>Property to find if entity is being saved</summary>
-    Public Property IsSaving() As Boolean
+    Public Property IsSaving() As Boolean Implements IBaseEntity.IsSaving
         Get
             Return False
         End Get
@@ -44,7 +44,7 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
         End Set
     End Property
 
-    Public Overridable Property ErrorMessages() As System.Collections.ArrayList
+    Public Overridable Property ErrorMessages() As System.Collections.ArrayList Implements IBaseEntity.ErrorMessages
         Get
             Return Nothing
         End Get
@@ -56,25 +56,49 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
 #End Region
 
 #Region "Property With Definition"
-    Public ReadOnly Property GUID() As String
+    ''' <summary>The record's name; masters override it with their own name column.</summary>
+    Public Overridable Property Name() As String Implements IBaseEntity.Name
+        Get
+            Return CStr(GetColumnValue("Name", ""))
+        End Get
+        Set(ByVal Value As String)
+            SetColumnValue("Name", Value)
+        End Set
+    End Property
+
+    ''' <summary>The record as a master entity, or Nothing for a child record.</summary>
+    Public ReadOnly Property MasterInterface() As IBaseMasterEntity Implements IBaseEntity.MasterInterface
+        Get
+            Return TryCast(Me, IBaseMasterEntity)
+        End Get
+    End Property
+
+    ''' <summary>Identity of the record across companies; masters build their own.</summary>
+    Public Overridable ReadOnly Property RemoteID() As String Implements IBaseEntity.RemoteID
+        Get
+            Return CStr(GetColumnValue("RemoteID", ""))
+        End Get
+    End Property
+
+    Public ReadOnly Property GUID() As String Implements IBaseEntity.GUID
         Get
             Return ""
         End Get
     End Property
 
-    Public Overridable ReadOnly Property PrimaryKey() As Integer
+    Public Overridable ReadOnly Property PrimaryKey() As Integer Implements IBaseEntity.PrimaryKey
         Get
             Return Nothing
         End Get
     End Property
 
-    Public ReadOnly Property IsAddMode() As Boolean Implements IBaseEntity.IsAddMode
+    Public ReadOnly Property IsAddMode() As Boolean
         Get
             Return False
         End Get
     End Property
 
-    Public Property UDF(ByVal name As String) As Object
+    Public Property UDF(ByVal name As String) As Object Implements IBaseEntity.UDF
         Get
             Return Nothing
         End Get
@@ -97,7 +121,7 @@ Public Function CompareTo(ByVal compareToEntity As Object) As Integer Implements
 Return Nothing
     End Function
 
-    Protected Overridable Function GetView() As IBaseView Implements IBaseEntity.GetView
+    Protected Overridable Function GetView() As IBaseView
         Return Nothing
     End Function
 
