@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Partial with its designer file, which declares its members.
 ''' </summary>
-Public Class DlgConfigureCheque
+Partial Public Class DlgConfigureCheque
 
 End Class

@@ -344,7 +344,7 @@ Public Class InvoicePrinting
         Return Nothing
     End Function
 
-    Private Function GetVATDetails() As Collections.Hashtable
+    Private Function GetVATDetails() As System.Collections.Hashtable
         Return Nothing
     End Function
 

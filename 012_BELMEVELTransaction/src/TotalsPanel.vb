@@ -64,7 +64,7 @@ Imports Syncfusion.Windows.Forms.Grid
 
     Sub New()
 
-        mHt = New Collections.Hashtable
+        mHt = New System.Collections.Hashtable
     End Sub
 
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)

@@ -7,7 +7,7 @@ Imports DRADEREL
 Imports BELMEVEL
 Imports GridExtensions
 Partial Class frmDescription
-    Implements BELMEVEL.IDescription
+    Implements IDescription
 
     Public Sub New()
         MyBase.New()
@@ -20,7 +20,7 @@ Partial Class frmDescription
     Private RowPosition, RateOfDuty_Row As Integer
 
     Dim mParam As ParamDescription
-    Public Property Parameters() As ParamDescription Implements BELMEVEL.IDescription.Parameters
+    Public Property Parameters() As ParamDescription Implements IDescription.Parameters
         Get
             Return mParam
         End Get
@@ -34,7 +34,7 @@ Partial Class frmDescription
     ''' Shadows Form.Owner with a plain stored value; assigning it does not make this form owned by
     ''' another window.
     ''' </summary>
-    Public Shadows Property Owner() As System.Windows.Forms.Form Implements BELMEVEL.IDescription.Owner
+    Public Shadows Property Owner() As System.Windows.Forms.Form Implements IDescription.Owner
         Get
             Return mOwner
         End Get
@@ -44,7 +44,7 @@ Partial Class frmDescription
     End Property
 
     Private mQuitUnConditionally As Boolean
-    Public Property QuitUnConditionally() As Boolean Implements BELMEVEL.IDescription.QuitUnConditionally
+    Public Property QuitUnConditionally() As Boolean Implements IDescription.QuitUnConditionally
         Get
             Return mQuitUnConditionally
         End Get

@@ -33,7 +33,7 @@ Partial Class frmManufacturingProcessOrder
     Private WithEvents lbl_DayOfWeek As Syncfusion.Windows.Forms.Tools.AutoLabel
     Private WithEvents lbl_No As System.Windows.Forms.Label
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
-    Private WithEvents pnlTop As BELMEVEL.BorderPanel
+    Private WithEvents pnlTop As BorderPanel
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Private WithEvents pnlOptionalPostDated As System.Windows.Forms.Panel

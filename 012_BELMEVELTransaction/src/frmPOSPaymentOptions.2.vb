@@ -15,13 +15,12 @@ Imports BELMEVEL.Transaction.frmTransactionAdditional
 ''' Payment dialog behind IPOSPayment. Parameters carries the DRADEREL data contract and the pending
 ''' cash, card and bank allocations that are merged into it.
 ''' </summary>
-Public Class frmPOSPaymentOptions
+Partial Public Class frmPOSPaymentOptions
     Implements IPOSPayment
 
 #Region " Implementation "
 
 #Region "Properties"
-    Public Property Parameters() As ParamPOSPayment Implements IPOSPayment.Parameters
 #End Region
 
 #Region "Methods"
@@ -234,9 +233,6 @@ Public Class frmPOSPaymentOptions
         Me.grd.SetColWidths()
     End Sub
 
-    Private Function GetCreditCardAccountingObject(ByVal iRow As Integer) As AccountingAllocation
-        Return Nothing
-    End Function
 
     Private Function GetBankAccountingObject(ByVal iRow As Integer) As AccountingAllocation
         Dim BK As AccountingAllocation
@@ -285,56 +281,24 @@ Public Class frmPOSPaymentOptions
         Return 0
     End Function
 
-    Private Function ValidateXMLBeforeClosing() As Boolean
-        Return False
-    End Function
 
-    Private Function ValidateCashRow(ByRef iRow As Integer, ByRef iCol As Integer, ByVal sValue As String, ByVal iID As Integer) As Boolean
-        Return False
-    End Function
 
-    Private Function ValidateCardRow(ByRef iRow As Integer, ByRef iCol As Integer, ByVal sValue As String, ByVal iID As Integer) As Boolean
-        Return False
-    End Function
 
-    Private Function ValidateChequeRow(ByRef iRow As Integer, ByRef iCol As Integer, ByVal sValue As String, ByVal iID As Integer) As Boolean
-        Return False
-    End Function
 
-    Private Function ValidateGrid(ByRef dRow As Integer, ByRef dCol As Integer, ByVal sValue As String, ByVal iID As Integer) As Boolean
-        Return False
-    End Function
 
     Private Function GetAmountofBankLedgers() As Decimal
         Return 0
     End Function
 
-    Private Function GetTotalAmountReceivedRow() As Integer
-        Return 0
-    End Function
 
-    Private Function GetTotalAmountDueRow() As Integer
-        Return 0
-    End Function
 
-    Private Sub ShowTotal()
-    End Sub
 
-    Private Function GetTotalAmountReceived() As Decimal
-        Return 0
-    End Function
 
     Private Sub grd_CurrentCellKeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles grd.CurrentCellKeyDown
 
     End Sub
 
-    Private Sub grd_ValidateCell(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean) Handles grd.ValidateCell
 
-    End Sub
-
-    Private Sub grd_ValidateCellOnLostFocus(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer) Handles grd.ValidateCellOnLostFocus
-
-    End Sub
 #End Region
 
 #End Region

@@ -9,7 +9,7 @@ Imports CommandMapper
 ''' Point-of-sale dialog that takes payment by cash, cheque or card. Each tender has its own row
 ''' handler, validator and accounting object getter, and the parameters are kept in mPayment.
 ''' </summary>
-Public Class frmPOSPaymentOptions
+Partial Public Class frmPOSPaymentOptions
     Implements IPOSPayment
 
 #Region "Variables"
@@ -38,17 +38,11 @@ Public Class frmPOSPaymentOptions
     ''' </summary>
     Public Event FillMsrDetails As IPOSPayment.FillMsrDetailsEventHandler Implements IPOSPayment.FillMsrDetails
 
-    Private Sub frmPOSPaymentOptions_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-
-    End Sub
 
     Private Sub grd_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grd.CurrentCellChanged
 
     End Sub
 
-    Private Sub grd_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles grd.Resize
-
-    End Sub
 
     Private Sub grd_ValidateCell(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean)
 
@@ -63,29 +57,16 @@ Public Class frmPOSPaymentOptions
 #Region "Forms Methods"
     Public Sub AutoFillMsrDetailsInGrid() Implements IPOSPayment.AutoFillMsrDetailsInGrid
     End Sub
-    Private Sub BeforeLoad()
-
-    End Sub
 
 #End Region
 
 #Region "Grid Methods"
-    Private Sub GridLoad()
-
-
-    End Sub
 
 #Region " Get Tender Type DataTable "
-    Private Function GetTenderTypeDataTable() As DataTable
-
-    End Function
 #End Region
 
 #Region " Get Bank Name DataTable "
 
-    Private Function GetBankNameLedgersDataTable() As DataTable
-
-    End Function
 
 #End Region
 
@@ -134,29 +115,16 @@ Public Class frmPOSPaymentOptions
 #End Region
 
 #Region "Is Exchange Item"
-    Private Sub RemoveUnnecessaryAccountingAllocationsTags()
-
-    End Sub
 #End Region
 
 
 #Region "Resize Payment Grids To View"
 
-    ''' <summary>
-    ''' The grd parameter shadows the form's grd field inside this method, so any grid can be
-    ''' resized from iStartCol onward.
-    ''' </summary>
-    Private Sub ResizeGridsForView(ByVal iStartCol As Integer, ByVal grd As Syncfusion.Windows.Forms.Grid.GridControl, ByVal adjustFreeWidthInCol As Integer)
-
-    End Sub
 
 #End Region
 
 #Region "Sets the data from the form to the Screen Object"
 
-    Public Sub SetData() Implements IPOSPayment.SetData
-
-    End Sub
 
 
 #End Region
@@ -233,15 +201,9 @@ Public Class frmPOSPaymentOptions
 #End Region
 
 #Region " Get Cash Accounting Object "
-    Private Function GetCashAccountingObject(ByVal iRow As Integer) As AccountingAllocation
-
-    End Function
 #End Region
 
 #Region " Get Bank Accounting Object "
-    Private Function GetBankAccountingObject(ByVal iRow As Integer) As AccountingAllocation
-
-    End Function
 #End Region
 
 #Region " Get Credit Card Accounting Object "

@@ -6,8 +6,8 @@ Partial Class frmPhysicalStock
     Public WithEvents txtVoucherNo As Landevel.UI.XpTextBoxFilter
     Private WithEvents lbl_VoucherTypeName As System.Windows.Forms.Label
     Public WithEvents txt_Narration As Landevel.UI.XpTextBoxFilter
-    Private WithEvents pnlTop As BELMEVEL.UI.Controls.BorderPanel
-    Private WithEvents pnlNarration As BELMEVEL.UI.Controls.BorderPanel
+    Private WithEvents pnlTop As BorderPanel
+    Private WithEvents pnlNarration As BorderPanel
     Friend WithEvents pnlEffectiveDate As System.Windows.Forms.Panel
     Friend WithEvents DTP_Effectivedate As BELMEVEL.UI.Controls.TallyDate
     Friend WithEvents pnlVoucherDate As System.Windows.Forms.Panel
@@ -38,8 +38,8 @@ Partial Class frmPhysicalStock
         Me.txtVoucherNo = New Landevel.UI.XpTextBoxFilter()
         Me.lbl_VoucherTypeName = New System.Windows.Forms.Label()
         Me.txt_Narration = New Landevel.UI.XpTextBoxFilter()
-        Me.pnlTop = New BELMEVEL.UI.Controls.BorderPanel()
-        Me.pnlNarration = New BELMEVEL.UI.Controls.BorderPanel()
+        Me.pnlTop = New BorderPanel()
+        Me.pnlNarration = New BorderPanel()
         Me.pnlEffectiveDate = New System.Windows.Forms.Panel()
         Me.lbl_EffectiveDate = New Syncfusion.Windows.Forms.Tools.AutoLabel()
         Me.DTP_Effectivedate = New BELMEVEL.UI.Controls.TallyDate()

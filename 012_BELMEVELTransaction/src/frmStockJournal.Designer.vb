@@ -73,7 +73,7 @@ Partial Public Class frmStockJournal
         Me.DTP_Effectivedate = New BELMEVEL.UI.Controls.TallyDate
         Me.pnlNarration = New System.Windows.Forms.Panel
         Me.lbl_DayofWeek = New Syncfusion.Windows.Forms.Tools.AutoLabel
-        Me.pnlTop = New BELMEVEL.BorderPanel
+        Me.pnlTop = New BorderPanel
         Me.pnlGrids = New System.Windows.Forms.TableLayoutPanel
         Me.cmbProject1 = New Landevel.UI.XpComboBox
         Me.lblProject1 = New Syncfusion.Windows.Forms.Tools.AutoLabel

@@ -9,7 +9,7 @@ Imports Syncfusion.Windows.Forms
 Imports Syncfusion
 <ColorScheme(ENUM_COLORSCHEME.Fuchsia)> _
 Public Class frmVoucher
-    Inherits BELMEVEL.frmVoucherBase
+    Inherits frmVoucherBase
     Implements ITransaction, BELMEVEL.ITrackFeatures, IShortcutKeys, BELMEVEL.IWindowID
 
 #Region "Private Constants"
@@ -181,7 +181,7 @@ Public Class frmVoucher
         End Set
     End Property
 
-    Private ReadOnly Property GetDrCrDataSource() As Collections.Specialized.StringCollection
+    Private ReadOnly Property GetDrCrDataSource() As System.Collections.Specialized.StringCollection
         Get
             Return Nothing
         End Get
