@@ -1,0 +1,41 @@
+''' <summary>
+''' The sub-entry dialogs' base on 013's BaseDialog (the DevExpress-form dialog with the Accept
+''' event): adds the parts the dialogs' designers lay out and fill, a master selector
+''' (cmb_Master / txt_Master) over a tab control with two pages, and a footer panel above a status
+''' bar with two panels. The tab control and the master selector stay hidden until a dialog
+''' shows them.
+''' </summary>
+Public Class XtraBaseDialog
+    Inherits BaseDialog
+
+    Protected WithEvents XTraTabControl1 As TabControl
+    Protected WithEvents XTraTabPage1 As TabPage
+    Protected WithEvents XTraTabPage2 As TabPage
+    Protected WithEvents cmb_Master As ComboBox
+    Protected WithEvents txt_Master As TextBox
+    Protected WithEvents pnl_Footer As Panel
+    Protected StatusBar1 As StatusBar
+    Protected StatusBarPanel1 As StatusBarPanel
+    Protected StatusBarPanel2 As StatusBarPanel
+
+    Public Sub New()
+        MyBase.New()
+        XTraTabControl1 = New TabControl With {.Name = "XTraTabControl1", .Dock = DockStyle.Fill, .Visible = False}
+        XTraTabPage1 = New TabPage With {.Name = "XTraTabPage1"}
+        XTraTabPage2 = New TabPage With {.Name = "XTraTabPage2"}
+        XTraTabControl1.TabPages.AddRange(New TabPage() {XTraTabPage1, XTraTabPage2})
+        cmb_Master = New ComboBox With {.Name = "cmb_Master", .Dock = DockStyle.Top, .Visible = False}
+        txt_Master = New TextBox With {.Name = "txt_Master", .Dock = DockStyle.Top, .Visible = False}
+        pnl_Footer = New Panel With {.Name = "pnl_Footer", .Dock = DockStyle.Bottom, .Height = 24}
+        StatusBarPanel1 = New StatusBarPanel With {.Name = "StatusBarPanel1", .AutoSize = StatusBarPanelAutoSize.Spring}
+        StatusBarPanel2 = New StatusBarPanel With {.Name = "StatusBarPanel2"}
+        StatusBar1 = New StatusBar With {.Name = "StatusBar1", .ShowPanels = True}
+        StatusBar1.Panels.AddRange(New StatusBarPanel() {StatusBarPanel1, StatusBarPanel2})
+        Controls.Add(XTraTabControl1)
+        Controls.Add(txt_Master)
+        Controls.Add(cmb_Master)
+        Controls.Add(pnl_Footer)
+        Controls.Add(StatusBar1)
+    End Sub
+
+End Class

@@ -1,0 +1,297 @@
+Imports System.ComponentModel
+Imports System.Data.SqlClient
+
+''' <summary>
+''' The voucher screens' base (payment, receipt, POS, stock/physical-stock/manufacturing journals,
+''' excise, additional cost...): the program's screen with a title, a button bar (New, Save,
+''' Delete, Previous, Next, Print, Preview, Insert, Help, Close) whose buttons call the
+''' overridable Save/Delete/LoadVoucher/PreviewVoucher, the voucher being entered (Document /
+''' IVoucher, VouchersID) and the save helpers the screens share: one SQL transaction
+''' (BeginTrans, ExecuteNonQueryInTrans, CommitTrans), the voucher number, the master-saved
+''' notice (OnMasterSave -> AfterMasterSave2) and error messages.
+''' </summary>
+Public Class frmVoucherBase
+    Inherits UI.BaseScreen
+
+    ''' <summary>Raised when a voucher was saved (after AfterMasterSave2 ran).</summary>
+    Public Event MasterSaved(ByVal sender As Object, ByVal e As MasterSaveEventArgs)
+
+#Region " Controls "
+    Protected WithEvents pnlButtons As FlowLayoutPanel
+    Protected WithEvents btnNew As Button
+    Protected WithEvents btnSave As Button
+    Protected WithEvents btnDelete As Button
+    Protected WithEvents btnPrev As Button
+    Protected WithEvents btnNext As Button
+    Protected WithEvents btnInsert As Button
+    Protected WithEvents btnPrint As Button
+    Protected WithEvents btnPreview As Button
+    Protected WithEvents btnAttachments As Button
+    Protected WithEvents btnUserButton1 As Button
+    Protected WithEvents btnHelp As Button
+    Protected WithEvents btnOk As Button
+    Protected WithEvents btn_Cancel As Button
+    Protected WithEvents btnClose As Button
+    Protected WithEvents pnl_grdContainer As Panel
+    Protected WithEvents pnl_Dtls As Panel
+    Protected WithEvents pnl_GridTop As Panel
+    Protected WithEvents pnl_Bottom As Panel
+    Protected WithEvents pnlPort As Panel
+    Protected WithEvents lbl_Show_printSetup As LinkLabel
+    Protected scHelp As HelpProvider
+#End Region
+
+#Region " State "
+    Private _document As DRADEREL.Voucher
+    Private _iVoucher As BELMEVEL.IVoucher
+    Private _connection As SqlConnection
+    Private _transaction As SqlTransaction
+
+    ''' <summary>The voucher's ID in the database; 0 while a new voucher is entered.</summary>
+    Public Property VouchersID() As Integer
+    Protected VoucherTypeID As Integer
+    ''' <summary>The screen's number (as the window lists know it) and its caption.</summary>
+    Protected FormID As Integer
+    Protected sFormID As String = String.Empty
+    Protected WindowTitle As String = String.Empty
+    ''' <summary>The columns of the voucher list the screen offers (id##caption*width... as the lists read them).</summary>
+    Protected ListColumns As String = String.Empty
+    Protected AutoNumber As Boolean
+    Protected SaveMasterTime As Boolean = True
+    Protected PageSignature As String = String.Empty
+    Protected IsChildForm As Boolean
+    Protected IsSaved As Boolean
+    Protected DocumentHasNoErrors As Boolean
+    Protected InActive As Boolean
+    Protected IsLoadCompleted As Boolean
+    Protected IsFormValidated As Boolean = True
+    Protected IsValidating As Boolean
+    Protected LoadDataOnValidating As Boolean = True
+    Protected BrandingNeeded As Boolean
+    Protected ProgressMessage As String = String.Empty
+    Protected StartDateTime As Date = Date.Today
+    Protected ChequeNumber As String = String.Empty
+    Protected ChequeDate As Date
+    Protected AccountBookIDs As Integer() = New Integer() {0}
+    Protected ShortcutKeys As New ArrayList
+
+    ''' <summary>The voucher being entered.</summary>
+    Protected Property Document() As DRADEREL.Voucher
+        Get
+            Return _document
+        End Get
+        Set(ByVal value As DRADEREL.Voucher)
+            _document = value
+            If value IsNot Nothing Then _iVoucher = value
+        End Set
+    End Property
+
+    ''' <summary>The voucher being entered, through its contract.</summary>
+    Protected Property IVoucher() As BELMEVEL.IVoucher
+        Get
+            Return _iVoucher
+        End Get
+        Set(ByVal value As BELMEVEL.IVoucher)
+            _iVoucher = value
+            _document = TryCast(value, DRADEREL.Voucher)
+        End Set
+    End Property
+
+    ''' <summary>True when an existing voucher is open (VouchersID set).</summary>
+    Protected ReadOnly Property IsInEditMode() As Boolean
+        Get
+            Return VouchersID > 0
+        End Get
+    End Property
+
+    ''' <summary>A new voucher takes its number automatically only when AutoNumber is on.</summary>
+    Protected Overridable ReadOnly Property AutoNumberOK() As Boolean
+        Get
+            Return AutoNumber
+        End Get
+    End Property
+#End Region
+
+    Public Sub New()
+        MyBase.New()
+        pnlButtons = New FlowLayoutPanel With {.Name = "pnlButtons", .Dock = DockStyle.Bottom, .Height = 30, .FlowDirection = FlowDirection.RightToLeft}
+        btnClose = NewButton("btnClose", "&Close")
+        btn_Cancel = NewButton("btn_Cancel", "Cancel")
+        btnOk = NewButton("btnOk", "&OK")
+        btnHelp = NewButton("btnHelp", "&Help")
+        btnUserButton1 = NewButton("btnUserButton1", String.Empty)
+        btnUserButton1.Visible = False
+        btnAttachments = NewButton("btnAttachments", "A&ttach")
+        btnPreview = NewButton("btnPreview", "Pre&view")
+        btnPrint = NewButton("btnPrint", "&Print")
+        btnInsert = NewButton("btnInsert", "&Insert")
+        btnNext = NewButton("btnNext", "Ne&xt")
+        btnPrev = NewButton("btnPrev", "Pre&v")
+        btnDelete = NewButton("btnDelete", "&Delete")
+        btnSave = NewButton("btnSave", "&Save")
+        btnNew = NewButton("btnNew", "&New")
+        btn_Cancel.Visible = False
+        btnOk.Visible = False
+        pnl_grdContainer = New Panel With {.Name = "pnl_grdContainer", .Dock = DockStyle.Fill}
+        pnl_GridTop = New Panel With {.Name = "pnl_GridTop", .Dock = DockStyle.Top, .Height = 0}
+        pnl_Dtls = New Panel With {.Name = "pnl_Dtls", .Dock = DockStyle.Bottom, .Height = 0}
+        pnl_Bottom = New Panel With {.Name = "pnl_Bottom", .Dock = DockStyle.Bottom, .Height = 0}
+        pnlPort = New Panel With {.Name = "pnlPort", .Dock = DockStyle.Bottom, .Height = 0}
+        lbl_Show_printSetup = New LinkLabel With {.Name = "lbl_Show_printSetup", .Text = "Print setup", .AutoSize = True, .Visible = False}
+        scHelp = New HelpProvider
+        pnlPort.Controls.Add(lbl_Show_printSetup)
+        Controls.Add(pnl_grdContainer)
+        Controls.Add(pnl_GridTop)
+        Controls.Add(pnl_Dtls)
+        Controls.Add(pnl_Bottom)
+        Controls.Add(pnlPort)
+        Controls.Add(pnlButtons)
+        KeyPreview = True
+    End Sub
+
+    Private Function NewButton(ByVal name As String, ByVal text As String) As Button
+        Dim b As New Button With {.Name = name, .Text = text, .AutoSize = True}
+        pnlButtons.Controls.Add(b)
+        Return b
+    End Function
+
+#Region " Overridables "
+    ''' <summary>Saves the voucher on screen.</summary>
+    Protected Overridable Sub Save()
+    End Sub
+
+    ''' <summary>Deletes the voucher on screen.</summary>
+    Protected Overridable Sub Delete()
+    End Sub
+
+    ''' <summary>Shows the voucher with this ID (0: a new, empty voucher).</summary>
+    Protected Overridable Sub LoadVoucher(ByVal iVouchersID As Integer)
+        VouchersID = iVouchersID
+    End Sub
+
+    ''' <summary>Shows the voucher given as an object (its ID boxed).</summary>
+    Protected Overridable Sub LoadVoucher(ByVal obj As Object)
+        LoadVoucher(CInt(obj))
+    End Sub
+
+    Protected Overridable Sub PreviewVoucher()
+    End Sub
+
+    Protected Overridable Sub Memorize()
+    End Sub
+
+    Protected Overridable Sub PrintAfterSavingVoucher(ByVal sGUID As String)
+    End Sub
+
+    ''' <summary>Called after a voucher was saved, with what was saved.</summary>
+    Protected Overridable Sub AfterMasterSave2(ByVal e As MasterSaveEventArgs)
+    End Sub
+
+    ''' <summary>Clears the screen for a new voucher.</summary>
+    Protected Overridable Sub EmptyFill()
+    End Sub
+
+    ''' <summary>True when the screen's entries may be saved.</summary>
+    Protected Overridable Function ValidateForm() As Boolean
+        Return True
+    End Function
+#End Region
+
+#Region " Save helpers "
+    ''' <summary>Tells the screen a voucher was saved: AfterMasterSave2, then the MasterSaved event.</summary>
+    Protected Sub OnMasterSave(ByVal e As MasterSaveEventArgs)
+        IsSaved = True
+        AfterMasterSave2(e)
+        RaiseEvent MasterSaved(Me, e)
+    End Sub
+
+    ''' <summary>Marks the start of a save.</summary>
+    Protected Sub IStartSavingVoucher()
+        IsSaved = False
+    End Sub
+
+    ''' <summary>Marks the voucher with this ID as saved.</summary>
+    Protected Sub ISavedVoucher(ByVal iVouchersID As Integer)
+        VouchersID = iVouchersID
+        IsSaved = True
+    End Sub
+
+    ''' <summary>Opens a connection to the company database and starts a transaction on it.</summary>
+    Protected Sub BeginTrans()
+        _connection = New SqlConnection(SqlClientConnectionString(GetDatabase()))
+        _connection.Open()
+        _transaction = _connection.BeginTransaction()
+    End Sub
+
+    ''' <summary>Runs a statement inside the transaction BeginTrans started; the rows it touched.</summary>
+    Protected Function ExecuteNonQueryInTrans(ByVal sql As String) As Integer
+        Using cmd As New SqlCommand(sql, _connection, _transaction)
+            Return cmd.ExecuteNonQuery()
+        End Using
+    End Function
+
+    ''' <summary>Commits the transaction BeginTrans started and closes its connection.</summary>
+    Protected Sub CommitTrans()
+        If _transaction IsNot Nothing Then _transaction.Commit()
+        CloseTrans()
+    End Sub
+
+    ''' <summary>Undoes the transaction BeginTrans started and closes its connection.</summary>
+    Protected Sub RollbackTrans()
+        If _transaction IsNot Nothing Then _transaction.Rollback()
+        CloseTrans()
+    End Sub
+
+    Private Sub CloseTrans()
+        _transaction = Nothing
+        If _connection IsNot Nothing Then _connection.Dispose()
+        _connection = Nothing
+    End Sub
+
+    ''' <summary>Shows an error of the screen (its number when not 0) and logs nothing else.</summary>
+    Protected Sub HandleError(ByVal number As Integer, ByVal message As String, Optional ByVal source As String = Nothing, Optional ByVal buttons As MessageBoxButtons = MessageBoxButtons.OK, Optional ByVal icon As MessageBoxIcon = MessageBoxIcon.Error)
+        MessageBox.Show(Me, If(number <> 0, number & ": ", String.Empty) & message, If(source, Text), buttons, icon)
+    End Sub
+
+    Protected Sub ShowErrorMsgBox(ByVal message As String)
+        MessageBox.Show(Me, message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+    End Sub
+
+    Protected Sub ShowMessageBoxError(ByVal message As String)
+        ShowErrorMsgBox(message)
+    End Sub
+
+    ''' <summary>The weekday name of a date, as shown beside the voucher date.</summary>
+    Protected Function DateOfWeek(ByVal d As Date) As String
+        Return d.DayOfWeek.ToString()
+    End Function
+
+    ''' <summary>Keeps the keys the screen offers (for the shortcut list).</summary>
+    Protected Sub PrepareShortcutKeys(ByVal keys As ArrayList)
+        ShortcutKeys = keys
+    End Sub
+#End Region
+
+#Region " Button bar "
+    Private Sub btnNew_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnNew.Click
+        LoadVoucher(0)
+    End Sub
+
+    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSave.Click
+        If ValidateForm() Then Save()
+    End Sub
+
+    Private Sub btnDelete_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnDelete.Click
+        Delete()
+    End Sub
+
+    Private Sub btnPreview_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnPreview.Click, btnPrint.Click
+        PreviewVoucher()
+    End Sub
+
+    Private Sub btnClose_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnClose.Click
+        Close()
+    End Sub
+#End Region
+
+End Class
