@@ -8,14 +8,13 @@
 Public MustInherit Class BaseChildEntity : Inherits BaseEntity : Implements IBaseChildEntity
 	Protected Sub New(ByVal _view As BaseView, ByVal row As DataRow)
 		MyBase.New()
-		' Every call throws, so any subclass constructor that chains here fails at
-		' construction. Derived types must chain to New(_view) instead.
-		Throw New NotSupportedException("Using BaseChildEntity.New(_view, row) is Obsolete")
+		Bind(_view, row)
 	End Sub
 
 
 	Public Sub New(ByVal _view As BaseView)
 		MyBase.New()
+		Bind(_view, Nothing)
 	End Sub
 
 #Region "Properties"
@@ -52,7 +51,7 @@ Public MustInherit Class BaseChildEntity : Inherits BaseEntity : Implements IBas
        ''' Declared Overridable and bound to IBaseEntity.GetXML, so a call made through the
        ''' interface reaches the subclass override.
        ''' </summary>
-       Public Overridable Function GetXML() As String Implements IBaseEntity.GetXML, IXML.GetXML
+       Public Overridable Function GetXML() As String Implements IXML.GetXML
            Return ""
        End Function
 

@@ -1,6 +1,5 @@
 Imports System.Runtime.InteropServices
 Imports TP.DataAccess
-Namespace Global.BELMEVEL
 ''' <summary>
 ''' Module members are shared, so code inside this namespace can call them without the CommonClass
 ''' prefix.
@@ -150,4 +149,3 @@ Public Module CommonClass
 #End Region
 
 End Module
-End Namespace
