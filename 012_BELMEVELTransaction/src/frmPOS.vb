@@ -397,7 +397,7 @@ Partial Public Class frmPOS
     ''' <summary>
     ''' Totals are filled first, and both grids' cell text is bound only after that.
     ''' </summary>
-    Sub FillItemDetails() Implements ITransaction.FillItemDetails
+    Sub FillItemDetails()
         ShowTotal()
 
         FillSubtotal()

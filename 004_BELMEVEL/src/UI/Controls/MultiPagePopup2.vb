@@ -1,0 +1,20 @@
+Namespace UI.Controls
+    ''' <summary>
+    ''' The print previews' page-setup popup: a popup container that opens when asked (unlike
+    ''' MultiPagePopup) and tells when it was closed without a choice (PopupCancelClick, on Escape).
+    ''' </summary>
+    Public Class MultiPagePopup2
+        Inherits Syncfusion.Windows.Forms.PopupControlContainer
+
+        Public Event PopupCancelClick As EventHandler
+
+        Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
+            If keyData = Keys.Escape Then
+                HidePopup()
+                RaiseEvent PopupCancelClick(Me, EventArgs.Empty)
+                Return True
+            End If
+            Return MyBase.ProcessCmdKey(msg, keyData)
+        End Function
+    End Class
+End Namespace
