@@ -6,11 +6,12 @@ Imports BELMEVEL.BaseMasterView
 ''' Master view over payment heads. CreatePaymentHeads is its factory for new entities.
 ''' </summary>
 Public Interface IPaymentHeadView
-    Inherits BELMEVEL.Payroll.IBaseMasterView
+    Inherits IBaseMasterView
 
 #Region " Methods "
 
     Function CreatePaymentHeads() As IPaymentHead
+    Function GetXML() As String
 
 #End Region
 

@@ -1,4 +1,5 @@
-// Stand-in for DevExpress.XtraTab.XtraTabControl (DevExpress.XtraTab): a tab control.
+// Stand-in for DevExpress.XtraTab.XtraTabControl (DevExpress.XtraTab): a Windows Forms
+// TabControl with DevExpress's names for the selected page and its change event.
 using System.Windows.Forms;
 
 namespace DevExpress.XtraTab
@@ -7,5 +8,30 @@ namespace DevExpress.XtraTab
     {
         public void BeginInit() { }
         public void EndInit() { }
+
+        private TabPage lastPage;
+
+        public event TabPageChangedEventHandler SelectedPageChanged;
+
+        public XtraTabPage SelectedTabPage
+        {
+            get { return SelectedTab as XtraTabPage; }
+            set { SelectedTab = value; }
+        }
+
+        public int SelectedTabPageIndex
+        {
+            get { return SelectedIndex; }
+            set { SelectedIndex = value; }
+        }
+
+        protected override void OnSelectedIndexChanged(System.EventArgs e)
+        {
+            base.OnSelectedIndexChanged(e);
+            TabPage prev = lastPage;
+            lastPage = SelectedTab;
+            if (SelectedPageChanged != null)
+                SelectedPageChanged(this, new TabPageChangedEventArgs(prev as XtraTabPage, SelectedTab as XtraTabPage));
+        }
     }
 }

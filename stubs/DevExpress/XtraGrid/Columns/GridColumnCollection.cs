@@ -1,30 +1,43 @@
 // Stand-in for DevExpress.XtraGrid.Columns.GridColumnCollection (DevExpress.XtraGrid): the
-// columns of a GridView, read from its grid's columns.
-using System.Collections;
+// columns of a view, found by position or field name.
 using System.Collections.Generic;
+using DevExpress.XtraGrid.Views.Base;
 
 namespace DevExpress.XtraGrid.Columns
 {
-    public class GridColumnCollection : IEnumerable
+    public class GridColumnCollection : List<GridColumn>
     {
-        private readonly Views.Grid.GridView view;
-        internal GridColumnCollection(Views.Grid.GridView view) { this.view = view; }
+        private readonly ColumnView view;
 
-        private List<GridColumn> Items
+        public GridColumnCollection(ColumnView view) { this.view = view; }
+
+        public GridColumn this[string fieldName] { get { return ColumnByFieldName(fieldName); } }
+
+        public new void Add(GridColumn column)
         {
-            get
-            {
-                var list = new List<GridColumn>();
-                if (view.GridControl != null)
-                    foreach (System.Windows.Forms.DataGridViewColumn c in view.GridControl.Columns) list.Add(new GridColumn(c));
-                return list;
-            }
+            column.View = view;
+            base.Add(column);
+            if (view != null) view.ApplyColumn(column);
         }
 
-        public GridColumn this[int index] { get { return Items[index]; } }
-        public GridColumn this[string fieldName] { get { return Items.Find(c => c.FieldName == fieldName); } }
-        public int Count { get { return Items.Count; } }
-        public void Clear() { view.GridControl?.Columns.Clear(); }
-        public IEnumerator GetEnumerator() { return Items.GetEnumerator(); }
+        public GridColumn AddField(string fieldName)
+        {
+            GridColumn c = new GridColumn();
+            c.FieldName = fieldName;
+            Add(c);
+            return c;
+        }
+
+        public void AddRange(GridColumn[] columns) { foreach (GridColumn c in columns) Add(c); }
+
+        public new void Clear()
+        {
+            foreach (GridColumn c in this) c.View = null;
+            base.Clear();
+            if (view != null) view.SortInfo.ClearCore();
+        }
+
+        public GridColumn ColumnByFieldName(string fieldName) { return Find(c => c.FieldName == fieldName); }
+        public GridColumn ColumnByName(string name) { return Find(c => c.Name == name); }
     }
 }
