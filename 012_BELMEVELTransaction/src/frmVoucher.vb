@@ -351,7 +351,7 @@ Public Class frmVoucher
     ''' Handles attaches this method to balloon.Click when the form is constructed, so balloon must
     ''' remain a WithEvents member.
     ''' </summary>
-    Private Sub balloon_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles balloon.Click
+    Private Sub balloon_Click(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
 
 #End Region

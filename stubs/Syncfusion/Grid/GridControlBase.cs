@@ -35,6 +35,8 @@ namespace Syncfusion.Windows.Forms.Grid
         public event EventHandler<GridCellClickEventArgs> CellClick;
         public event EventHandler<GridCellClickEventArgs> CellDoubleClick;
         public event EventHandler<GridCellClickEventArgs> CheckBoxClick;
+        public event EventHandler<GridCellPushButtonClickEventArgs> PushButtonClick;
+        public event EventHandler<GridCurrentCellShowingDropDownEventArgs> CurrentCellShowingDropDown;
         public event EventHandler<GridRowColIndexChangedEventArgs> LeftColChanged;
         public event EventHandler<GridRowColIndexChangedEventArgs> TopRowChanged;
         public event EventHandler<GridRowColIndexChangedEventArgs> TopRowIndexChanged;
@@ -265,6 +267,8 @@ namespace Syncfusion.Windows.Forms.Grid
                 Rectangle box = new Rectangle(rc.X + (rc.Width - 13) / 2, rc.Y + (rc.Height - 13) / 2, 13, 13);
                 ControlPaint.DrawCheckBox(g, box, IsChecked(style) ? ButtonState.Checked : ButtonState.Normal);
             }
+            else if (style.CellType != null && CellModels.ContainsKey(style.CellType) && !(editing && r == CurrentCell.RowIndex && c == CurrentCell.ColIndex))
+                CellRendererFor(r, c).Draw(g, rc, r, c, style);
             else if (!(editing && r == CurrentCell.RowIndex && c == CurrentCell.ColIndex))
             {
                 string text = style.FormattedText;
@@ -523,6 +527,8 @@ namespace Syncfusion.Windows.Forms.Grid
                 OnCheckBoxClick(ce);
                 if (!ce.Cancel) model[r, c].CellValue = !IsChecked(model[r, c]);
             }
+            if (r > 0 && c > 0 && string.Equals(model[r, c].CellType, "PushButton", StringComparison.OrdinalIgnoreCase) && model[r, c].Enabled)
+                PushButtonClick?.Invoke(this, new GridCellPushButtonClickEventArgs(r, c));
             OnCellClick(ce);
         }
 
