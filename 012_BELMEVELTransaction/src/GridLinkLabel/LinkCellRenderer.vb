@@ -221,7 +221,7 @@ Namespace GridLinkLabel
     ''' Row heights keyed by row index.
     ''' </summary>
     Module RowHeight
-        Dim ht As Collections.Hashtable = New Collections.Hashtable
+        Dim ht As System.Collections.Hashtable = New System.Collections.Hashtable
 
         Public Sub Add(ByVal rowIndex As Integer, ByVal height As Integer)
 
