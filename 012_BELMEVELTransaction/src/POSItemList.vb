@@ -33,7 +33,7 @@ Public Class POSItemList
     End Sub
 
 #Region " IDisposable Support "
-    Public Overloads Sub Dispose()
+    Public Overloads Sub Dispose() Implements IDisposable.Dispose
         Dispose(True)
         GC.SuppressFinalize(Me)
     End Sub

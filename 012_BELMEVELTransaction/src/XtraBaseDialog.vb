@@ -7,6 +7,7 @@
 ''' </summary>
 Public Class XtraBaseDialog
     Inherits BaseDialog
+    Implements IBaseDialog
 
     Protected WithEvents XTraTabControl1 As TabControl
     Protected WithEvents XTraTabPage1 As TabPage
@@ -37,5 +38,28 @@ Public Class XtraBaseDialog
         Controls.Add(pnl_Footer)
         Controls.Add(StatusBar1)
     End Sub
+
+    Private Function ShowDialogAsBaseDialog() As DialogResult Implements IBaseDialog.ShowDialog
+        Return ShowDialog()
+    End Function
+
+    Private Property OwnerAsBaseDialog() As Form Implements IBaseDialog.Owner
+        Get
+            Return Owner
+        End Get
+        Set(ByVal value As Form)
+            Owner = value
+        End Set
+    End Property
+
+    ''' <summary>BaseDialog's QuitUnConditionally flag, through the dialog contract.</summary>
+    Private Property QuitUnConditionallyAsBaseDialog() As Boolean Implements IBaseDialog.QuitUnConditionally
+        Get
+            Return QuitUnConditionally
+        End Get
+        Set(ByVal value As Boolean)
+            QuitUnConditionally = value
+        End Set
+    End Property
 
 End Class

@@ -96,6 +96,20 @@ Partial Class frmDescription
 
     End Function
 
+    ''' <summary>
+    ''' IDescription.SetData: shows the item's own description lines (the allocation's user
+    ''' descriptions, one line each).
+    ''' </summary>
+    Private Sub SetDataFromParameters() Implements IDescription.SetData
+        Dim lines As New List(Of String)
+        If mParam IsNot Nothing AndAlso mParam.IA IsNot Nothing Then
+            For Each d As IUserDescription In mParam.IA.List_USERDESCRIPTION
+                lines.Add(d.UserDescription)
+            Next
+        End If
+        SetData(String.Join(vbCrLf, lines.ToArray()))
+    End Sub
+
     Public Sub SetData(ByVal Desc As String)
         Dim col, row, totRows As Integer
         Dim colStart As Integer = 0

@@ -38,7 +38,7 @@ Public Class frmExciseManufacturingDetailsForPurchase
     ''' opening balance is read from row 0 of the amount column on every Accept, whether or not
     ''' it was cancelled.
     ''' </summary>
-    Private Sub frmExciseDetailsForPurchase_Accept(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Accept
+    Private Sub frmExciseDetailsForPurchase_Accept(ByVal sender As Object, ByRef e As System.ComponentModel.CancelEventArgs) Handles Me.Accept
         e.Cancel = Not AcceptScreen()
         mOpeningBalance = grd.Item(0, COL_AMOUNT)
     End Sub

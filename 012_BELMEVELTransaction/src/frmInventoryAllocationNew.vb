@@ -57,7 +57,7 @@ Public Class frmInventoryAllocationNew : Inherits XtraBaseDialog : Implements II
     End Sub
     Private Sub grd_CurrentCellKeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles grd.CurrentCellKeyDown
     End Sub
-    Private Sub frmInventoryAllocationNew_Accept(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Accept
+    Private Sub frmInventoryAllocationNew_Accept(ByVal sender As Object, ByRef e As System.ComponentModel.CancelEventArgs) Handles MyBase.Accept
     End Sub
     Private Sub frmInventoryAllocationNew_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     End Sub

@@ -321,7 +321,7 @@ Partial Friend Class frmServiceTaxBillwiseDetails
 
     End Function
 
-    Private Sub frmServiceTaxBillwiseDetails_Accept(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Accept
+    Private Sub frmServiceTaxBillwiseDetails_Accept(ByVal sender As Object, ByRef e As System.ComponentModel.CancelEventArgs) Handles Me.Accept
         ' Closing through Accept is blocked whenever AcceptScreen returns False.
         e.Cancel = Not AcceptScreen()
     End Sub

@@ -82,7 +82,7 @@ Partial Public Class frmServiceTaxOpeningBillDetails
 
     End Sub
 
-    Private Sub frmServiceTaxOpeningBillDetails_Accept(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Accept
+    Private Sub frmServiceTaxOpeningBillDetails_Accept(ByVal sender As Object, ByRef e As System.ComponentModel.CancelEventArgs) Handles Me.Accept
         ' Returning False from AcceptScreen keeps the dialog open.
         e.Cancel = Not AcceptScreen()
     End Sub

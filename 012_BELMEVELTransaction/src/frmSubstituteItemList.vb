@@ -40,7 +40,7 @@ Partial Public Class frmSubstituteItemList
     ''' With no data rows there is nothing to pick, so accepting raises a UserException asking the
     ''' user to select an item.
     ''' </summary>
-    Private Sub frmSubstituteItemList_Accept(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Accept
+    Private Sub frmSubstituteItemList_Accept(ByVal sender As Object, ByRef e As System.ComponentModel.CancelEventArgs) Handles Me.Accept
         If Not Me.grd.DataRowCount > 0 Then
             Throw New UserException(UserException.DataException.GridDataException, "Select Item")
         End If

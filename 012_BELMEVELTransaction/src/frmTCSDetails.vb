@@ -98,7 +98,7 @@ Partial Public Class frmTCSDetails
 
 #End Region
 #Region "Form Events"
-    Private Sub frmTCSDetails_Accept(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Accept
+    Private Sub frmTCSDetails_Accept(ByVal sender As Object, ByRef e As System.ComponentModel.CancelEventArgs) Handles Me.Accept
     End Sub
     Private Sub frmTCSDetails_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     End Sub
