@@ -164,6 +164,19 @@ Public Class ChildWindowFactory
     End Function
 
 
+
+    ''' <summary>
+    ''' The sub-entry window for a dialog contract: a new instance of the window class of this
+    ''' assembly that implements it (Nothing while no window implements the contract).
+    ''' </summary>
+    Public Shared Function GetWindow(ByVal windowInterface As Type) As Object
+        For Each t As Type In GetType(ChildWindowFactory).Assembly.GetTypes()
+            If t.IsClass AndAlso Not t.IsAbstract AndAlso windowInterface.IsAssignableFrom(t) AndAlso t.GetConstructor(Type.EmptyTypes) IsNot Nothing Then
+                Return Activator.CreateInstance(t)
+            End If
+        Next
+        Return Nothing
+    End Function
 End Class
 
 ''' <summary>
