@@ -41,7 +41,7 @@ Namespace Global.BELMEVEL.Cache
             Dim dt As DataTable = Nothing
             SyncLock _tables
                 If Not _tables.TryGetValue(sql, dt) Then
-                    dt = New DBMisc().GetDataTableSQL(sql)
+                    dt = New Global.BELMEVEL.DBMisc().GetDataTableSQL(sql)
                     If Not String.IsNullOrEmpty(tableName) Then dt.TableName = tableName
                     If Not String.IsNullOrEmpty(keyColumn) AndAlso dt.Columns.Contains(keyColumn) Then dt.PrimaryKey = New DataColumn() {dt.Columns(keyColumn)}
                     _tables(sql) = dt

@@ -18,6 +18,7 @@ namespace DevExpress.XtraBars
         public BarDockStyle DockStyle { get; set; } = BarDockStyle.Top;
         public LinksInfo LinksPersistInfo { get; private set; }
         public BarOptions OptionsBar { get; } = new BarOptions();
+        public System.Drawing.Point FloatLocation { get; set; }
         public StateAppearances BarAppearance { get; } = new StateAppearances();
         public BarManager Manager { get; internal set; }
 

@@ -3,5 +3,7 @@ namespace DevExpress.XtraBars
 {
     public class BarButtonItem : BarItem
     {
+        public string Description { get; set; }
+        public int GroupIndex { get; set; }
     }
 }

@@ -9,6 +9,7 @@ namespace DevExpress.XtraBars
     {
         public RepositoryItem Edit { get; set; }
         public int EditHeight { get; set; }
+        public int Width { get; set; }
         private object editValue;
 
         /// <summary>The editor's value; setting a different value raises EditValueChanged.</summary>

@@ -9,5 +9,8 @@ namespace DevExpress.XtraBars
         public DefaultBarAndDockingController() { }
         public DefaultBarAndDockingController(IContainer container) : this() { container?.Add(this); }
         public BarAndDockingController Controller { get; } = new BarAndDockingController();
+        /// <summary>The controller's bar looks.</summary>
+        public BarManagerAppearances AppearancesBar { get { return Controller.AppearancesBar; } }
+        public DevExpress.Utils.ImageCollectionStreamer ImageStream { get; set; }
     }
 }

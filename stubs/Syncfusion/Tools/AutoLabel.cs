@@ -11,5 +11,11 @@ namespace Syncfusion.Windows.Forms.Tools
         public bool ModifyFontStyleByCulture { get; set; }
         public Size BeforeTouchSize { get; set; }
         public Control LabeledControl { get; set; }
+        public bool AutoDetect { get; set; }
+        public bool SingleLineAutoSize { get; set; }
+        public bool EndEllipsis { get; set; }
+        public bool ContinuesMarquee { get; set; }
+        public bool ResetOnEmptyImageOrText { get; set; }
+        public Border3DSide BorderSides { get; set; }
     }
 }

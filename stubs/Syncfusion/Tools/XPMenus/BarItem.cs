@@ -10,6 +10,8 @@ namespace Syncfusion.Windows.Forms.Tools.XPMenus
         public string Text { get; set; } = "";
         public bool BeginGroup { get; set; }
         public bool Enabled { get; set; } = true;
+        public string ToolTipText { get; set; }
+        public int ImageIndex { get; set; } = -1;
 
         public event EventHandler Click;
 

@@ -6,6 +6,7 @@ namespace Syncfusion.Windows.Forms.Tools.XPMenus
     {
         Default,
         Enable,
-        Disable
+        Disable,
+        Disabled
     }
 }

@@ -7,6 +7,7 @@ namespace DevExpress.XtraGrid.Views.Base
     public class ColumnViewOptionsView
     {
         public bool ShowGroupPanel { get; set; } = true;
+        public bool ShowDetailButtons { get; set; } = true;
         public bool ShowAutoFilterRow { get; set; }
         public bool RowAutoHeight { get; set; }
         public bool ShowFooter { get; set; }
