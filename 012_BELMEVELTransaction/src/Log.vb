@@ -11,4 +11,8 @@ Public Module Log
             Logger.Debug(message)
         End If
     End Sub
+
+    Public Sub Info(ByVal message As String)
+        Logger.Info(message)
+    End Sub
 End Module

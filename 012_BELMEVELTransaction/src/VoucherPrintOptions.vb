@@ -62,4 +62,16 @@ Public Class VoucherPrintOptions
     Public PrintCompanyServiceTaxNo As Boolean
     Public NetRate As Boolean
     Public ShowAttributes As Boolean
+    ' The print template's item-detail settings (read from its "DisplayQuantity", "Valuation",
+    ' "AltQtyDisp", "ShowActualBilled", "Precision", "HideUnderline", "ShowZero*Fields" entries).
+    Public displayqty As Boolean
+    Public valuation As Integer
+    Public altqtydisp As Integer
+    Public ShowActualBilled As Boolean
+    Public Precision As Integer
+    Public Numeric As Integer
+    Public hideUnderline As Boolean
+    Public bShowZeroAmount As Boolean
+    Public bShowZeroQty As Boolean
+    Public HasCalledAfterSave As Boolean
 End Class

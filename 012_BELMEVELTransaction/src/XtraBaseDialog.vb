@@ -19,6 +19,9 @@ Public Class XtraBaseDialog
     Protected StatusBarPanel1 As StatusBarPanel
     Protected StatusBarPanel2 As StatusBarPanel
 
+    ''' <summary>The dialog's parameter object (each dialog reads it as its own Param type).</summary>
+    Public Property Parameters() As Object
+
     Public Sub New()
         MyBase.New()
         XTraTabControl1 = New TabControl With {.Name = "XTraTabControl1", .Dock = DockStyle.Fill, .Visible = False}
