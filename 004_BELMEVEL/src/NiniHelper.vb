@@ -29,7 +29,42 @@ Public Class NiniHelper
     Public Sub New(ByVal filename As String)
         LoadConfigFile(filename)
     End Sub
+
+    ''' <summary>
+    ''' Settings of a derived settings class: kept in "(class name).xml" in the program's folder
+    ''' (made empty when missing), in the section named after the class; sSetting gives the value
+    ''' set with AddDefault while none is stored.
+    ''' </summary>
+    Public Sub New()
+        Dim filename As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, Me.GetType().Name & ".xml")
+        If Not IO.File.Exists(filename) Then IO.File.WriteAllText(filename, "<Nini />")
+        LoadConfigFile(filename)
+        ConfigName = Me.GetType().Name
+    End Sub
 #End Region
+
+    Private ReadOnly mDefaults As New Dictionary(Of String, Object)
+
+    ''' <summary>The value sSetting gives for key while none is stored.</summary>
+    Protected Sub AddDefault(ByVal key As String, ByVal value As Object)
+        mDefaults(key) = value
+    End Sub
+
+    ''' <summary>A setting of the current section (its default while unset); setting it stores and saves it.</summary>
+    Protected Property sSetting(ByVal key As String) As Object
+        Get
+            Dim config As IConfig = source.Configs(ConfigName)
+            If config IsNot Nothing AndAlso config.Contains(key) Then Return config.Get(key)
+            Dim value As Object = Nothing
+            mDefaults.TryGetValue(key, value)
+            Return value
+        End Get
+        Set(ByVal value As Object)
+            If source.Configs(ConfigName) Is Nothing Then source.Configs.Add(ConfigName)
+            source.Configs(ConfigName).Set(key, value)
+            source.Save()
+        End Set
+    End Property
 
 #Region " Functions & Procedures "
     Private Sub LoadConfigFile(ByVal filename As String)
