@@ -12,6 +12,10 @@ Public MustInherit Class BaseChildEntity : Inherits BaseEntity : Implements IBas
 	End Sub
 
 
+	Public Sub New()
+		MyBase.New()
+	End Sub
+
 	Public Sub New(ByVal _view As BaseView)
 		MyBase.New()
 		Bind(_view, Nothing)
@@ -20,9 +24,10 @@ Public MustInherit Class BaseChildEntity : Inherits BaseEntity : Implements IBas
 #Region "Properties"
 	Public Overrides Property ErrorMessages() As System.Collections.ArrayList
 		Get
-			Return Nothing
+			Return MyBase.ErrorMessages
 		End Get
 		Set(ByVal Value As System.Collections.ArrayList)
+			MyBase.ErrorMessages = Value
 		End Set
 	End Property
 
