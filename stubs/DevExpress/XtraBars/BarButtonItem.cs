@@ -6,5 +6,7 @@ namespace DevExpress.XtraBars
         public System.Drawing.Size Size { get; set; }
         public BarButtonStyle ButtonStyle { get; set; }
         public bool Down { get; set; }
+        public string Description { get; set; }
+        public int GroupIndex { get; set; }
     }
 }
