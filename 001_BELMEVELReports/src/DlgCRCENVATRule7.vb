@@ -4,7 +4,7 @@ Imports BELMEVEL.UI.Controls
 ''' Options dialog for the CENVAT Rule 7 report. Unlike the other dialogs it takes no window id.
 ''' </summary>
 Public Class DlgCRCENVATRule7
-    Inherits BELMEVEL.BaseDlgReportCustomize
+    Inherits BaseDlgReportCustomize
     Implements BELMEVEL.IReportCustomizeDialog
 
     Public DisplayOptions As ParamCENVATRule7

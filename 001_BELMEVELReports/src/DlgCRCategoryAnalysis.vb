@@ -16,7 +16,7 @@ Imports BELMEVEL.UI.Controls
 ''' </summary>
 <Serializable()> _
 Public Class DlgCRCategoryAnalysis
-    Inherits BELMEVEL.BaseDlgReportCustomize
+    Inherits BaseDlgReportCustomize
     Implements BELMEVEL.IReportCustomizeDialog
 #End Region
 

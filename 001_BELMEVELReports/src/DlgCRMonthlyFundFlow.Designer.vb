@@ -3,7 +3,7 @@ Imports Landevel.UI
 Imports BELMEVEL.UI.Controls
 
 Partial Class DlgCRMonthlyFundFlow
-    Inherits BELMEVEL.BaseDlgReportCustomize
+    Inherits BaseDlgReportCustomize
 
 #Region ""
     Friend WithEvents TabControlExt2 As TabControlAdv

@@ -1,5 +1,5 @@
 Partial Class DlgCROrderDetails
-    Inherits BELMEVEL.BaseDlgReportCustomize
+    Inherits BaseDlgReportCustomize
 
 #Region ""
     Friend WithEvents TabControlExt2 As Syncfusion.Windows.Forms.Tools.TabControlAdv

@@ -17,7 +17,7 @@ Imports BELMEVEL.UI.Controls
 ''' </summary>
 <Serializable()> _
 Public Class DlgCertificate
-    Inherits BELMEVEL.BaseDlgReportCustomize
+    Inherits BaseDlgReportCustomize
     Implements BELMEVEL.IReportCustomizeDialog
 #End Region
 

@@ -333,6 +333,10 @@ Friend Class frmMonthlyAttendanceNew
 
 
     End Sub
+    ''' <summary>Rebuilds the report (IReport).</summary>
+    Public Sub RefreshReport(ByVal sender As Object) Implements IReportForm.RefreshReport
+        UpdateReport()
+    End Sub
     Public Sub UpdateReport() Implements IReportForm.UpdateReport
 
 

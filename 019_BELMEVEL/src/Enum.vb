@@ -232,6 +232,32 @@ End Enum
 Public Enum eTabIndex
     DateTab = 0
     OtherTab = 3
+    Date_Tab = 0
+    eDateTab = 0
+    etiDate = 0
+    DateRangeTab = 0
+    DATE_TYPE = 0
+    Default = 0
+    FONT = 1
+    Appearance = 1
+    ChartTabIndex = 2
+    DISPLAY = 3
+    Setting = 3
+    eTab_Required = 3
+    SelectedIndex = 3
+    Customized = 4
+    ConfigureReport = 5
+    ePageLayout = 6
+    Auto = 7
+    eTabIndexNoShowFormatOption = 8
+    ttiNoTabSelected = -1
+    TABLEDGER = 10
+    TABINTEREST = 11
+    TABFINE = 12
+    TABREBATE = 13
+    TABTAXABLE = 14
+    TABMISCADDITION = 15
+    TABMISCLESS = 16
 End Enum
 ''' <summary>
 ''' Numbering starts at 1, so an eStatus field left at its default holds 0, which matches no

@@ -1,0 +1,130 @@
+Imports Syncfusion.Windows.Forms.Grid
+
+''' <summary>
+''' Base of the report windows: holds the report's options and title, implements the report
+''' window contract (IReportForm) with defaults a report overrides, and gives the helpers the
+''' reports share (wait cursor, customize dialog, grid lists for printing and export).
+''' </summary>
+Public Class BaseReports
+    Inherits Form
+    Implements IReportForm
+
+    ''' <summary>The report's options (its ParamX object).</summary>
+    Public Property Options() As Object
+    ''' <summary>The title shown on the window and printed above the report.</summary>
+    Public Property ReportTitle() As String
+    ''' <summary>The key the window is registered under in the main window.</summary>
+    Public Property WindowKey() As String
+    Public Property IsActive() As Boolean
+    Public Property AllowDragDrop() As Boolean
+    ''' <summary>Whether the customize dialog applies its changes to the report as they are made.</summary>
+    Public Property ShowReportOnDialogChange() As Boolean
+    ''' <summary>The grid the user works in; the first grid of the report when none was set.</summary>
+    Public Property ActiveGrid() As GridControl
+        Get
+            If mActiveGrid Is Nothing Then
+                Dim grids As GridControl() = GetGrids()
+                If grids IsNot Nothing AndAlso grids.Length > 0 Then Return grids(0)
+            End If
+            Return mActiveGrid
+        End Get
+        Set(ByVal value As GridControl)
+            mActiveGrid = value
+        End Set
+    End Property
+    Private mActiveGrid As GridControl
+
+    Public Sub New()
+    End Sub
+
+    ''' <summary>Shows the wait cursor while the report is being built, the default one after.</summary>
+    Public Sub ShowWaitCursor(ByVal bShow As Boolean)
+        Me.Cursor = If(bShow, Cursors.WaitCursor, Cursors.Default)
+    End Sub
+
+    ''' <summary>The report's settings as XML, saved with a customized report.</summary>
+    Protected Overridable Function GetXML() As String
+        Return ""
+    End Function
+
+    Public Overridable Sub Reset()
+    End Sub
+
+    Protected Overridable Sub CreateLetter()
+    End Sub
+
+    Protected Overridable Sub ResizeGridForPrinting(ByVal sender As Object, ByVal e As ResizeGridEventArgs)
+    End Sub
+
+    ''' <summary>The report's grids, in the order they are printed, one after the other.</summary>
+    Protected Function GetMultiGridControl() As GridControl()
+        Dim grids As New List(Of GridControl)
+        CollectGrids(Me, grids)
+        Return grids.ToArray()
+    End Function
+
+    Private Shared Sub CollectGrids(ByVal parent As Control, ByVal grids As List(Of GridControl))
+        For Each c As Control In parent.Controls
+            If TypeOf c Is GridControl Then
+                grids.Add(DirectCast(c, GridControl))
+            Else
+                CollectGrids(c, grids)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Whether each grid of GetMultiGridControl is merged with the one before it when printed.</summary>
+    Protected Function GetMergeOrder() As Boolean()
+        Dim grids As GridControl() = GetMultiGridControl()
+        Dim order(grids.Length - 1) As Boolean
+        For i As Integer = 1 To order.Length - 1
+            order(i) = True
+        Next
+        Return order
+    End Function
+
+    ''' <summary>A file name in the user's documents folder for an export of this report.</summary>
+    Protected Function GetGeneratedFormFileName(ByVal fileName As String) As String
+        Return IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), fileName)
+    End Function
+
+#Region "IReportForm"
+    Public Overridable Sub RefreshReport(ByVal sender As Object) Implements IReportForm.RefreshReport
+        UpdateReport()
+    End Sub
+
+    Public Overridable Function GetReportTitle() As String Implements IReportForm.GetReportTitle
+        Return ReportTitle
+    End Function
+
+    Public Overridable Function GetDateRange() As String Implements IReportForm.GetDateRange
+        Dim o As ReportOptionsBase = TryCast(Options, ReportOptionsBase)
+        If o Is Nothing Then Return ""
+        Return o.StartDate.ToString("dd-MMM-yyyy") & " to " & o.EndDate.ToString("dd-MMM-yyyy")
+    End Function
+
+    Public Overridable Function GetGridMergeOrder() As Boolean() Implements IReportForm.GetGridMergeOrder
+        Return GetMergeOrder()
+    End Function
+
+    Public Overridable Function GetGrids() As GridControl() Implements IReportForm.GetGrids
+        Return GetMultiGridControl()
+    End Function
+
+    Public Overridable Sub ShowCustomize(ByVal eTab As eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements IReportForm.ShowCustomize
+    End Sub
+
+    Public Overridable Sub ResizeToFit() Implements IReportForm.ResizeToFit
+    End Sub
+
+    Public Overridable Sub SetParam(ByVal Options As Object) Implements IReportForm.SetParam
+        Me.Options = Options
+    End Sub
+
+    Public Overridable Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
+    End Sub
+
+    Public Overridable Sub UpdateReport() Implements IReportForm.UpdateReport
+    End Sub
+#End Region
+End Class
