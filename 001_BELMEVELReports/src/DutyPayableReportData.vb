@@ -17,7 +17,7 @@ Public Class DutyPayableReportData
 #Region "Grid Variable"
     Dim dtCess As DataTable
     Dim sSql As String
-    Dim DisplayOptions As BELMEVEL.Transaction.Exc.ParamRG23_A_PartII
+    Dim DisplayOptions As ParamRG23_A_PartII
     ''' <summary>
     ''' Totals are Decimal so money sums add exactly, without binary floating-point rounding.
     ''' </summary>

@@ -17,6 +17,12 @@ Public Class ReportOptionsBase
 	Private mCurrencySymbol As String
 	Private mCurrencyExchangeRate As Decimal
 
+	''' <summary>How the amounts of a report are aligned.</summary>
+	Public Enum eAlignment
+		LeftAlign
+		RightAlign
+	End Enum
+
 	Public Sub New()
 	End Sub
 

@@ -237,7 +237,7 @@ Public Enum eTabIndex
     etiDate = 0
     DateRangeTab = 0
     DATE_TYPE = 0
-    Default = 0
+    [Default] = 0
     FONT = 1
     Appearance = 1
     ChartTabIndex = 2
