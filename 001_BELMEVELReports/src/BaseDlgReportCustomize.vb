@@ -5,6 +5,7 @@
 ''' </summary>
 Public Class BaseDlgReportCustomize
     Inherits Form
+    Implements IReportCustomizeDialog
 
     Protected bFontTab As Boolean
     Protected bChartTab As Boolean
@@ -47,4 +48,23 @@ Public Class BaseDlgReportCustomize
 
     Public Overridable Sub Reset()
     End Sub
+
+#Region "IReportCustomizeDialog"
+    ''' <summary>Writes the dialog's choices into the options object; each dialog does its own.</summary>
+    Public Overridable Sub UpdateReportParameters() Implements IReportCustomizeDialog.UpdateReportParameters
+    End Sub
+
+    ''' <summary>Takes the options object the dialog edits.</summary>
+    Public Overridable Sub UpdateControls(ByVal prop As Object) Implements IReportCustomizeDialog.UpdateControls
+        Me.prop = prop
+    End Sub
+
+    Public Overridable Function GetObjectToSerialize() As Object Implements IReportCustomizeDialog.GetObjectToSerialize
+        Return prop
+    End Function
+
+    Public Overridable Function GetReportWindowID() As String Implements IReportCustomizeDialog.GetReportWindowID
+        Return strWindowID
+    End Function
+#End Region
 End Class

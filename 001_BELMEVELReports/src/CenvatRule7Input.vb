@@ -48,6 +48,11 @@ Public Class CenvatRule7Input
 #End Region
 
 #Region "Update Report"
+    ''' <summary>Rebuilds the report (IReport).</summary>
+    Public Sub RefreshReport(ByVal sender As Object) Implements IReportForm.RefreshReport
+        UpdateReport()
+    End Sub
+
     Public Sub UpdateReport() Implements IReportForm.UpdateReport
         Dim oDAL As DAL.DBConn
         Dim oDr As SqlClient.SqlDataReader

@@ -38,13 +38,13 @@ Public Class DlgCRExciseStockRegister
 #Region "Methods to implement the interface"
 
 
-    Public Function GetObjectToSerialize() As Object Implements IReportCustomizeDialog.GetReportParameter
+    Public Function GetObjectToSerialize() As Object Implements IReportCustomizeDialog.GetObjectToSerialize
         Return DisplayOptions
     End Function
     Public Function GetReportWindowID() As String Implements IReportCustomizeDialog.GetReportWindowID
         Return sWindowID
     End Function
-    Public Sub UpdateControls(ByVal prop As Object) Implements IReportCustomizeDialog.BindControlsValues
+    Public Sub UpdateControls(ByVal prop As Object) Implements IReportCustomizeDialog.UpdateControls
         ' A value of any other type throws InvalidCastException here.
         DisplayOptions = CType(prop, ParamExciseStockRegister)
     End Sub

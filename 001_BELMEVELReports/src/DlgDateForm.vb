@@ -137,7 +137,7 @@ Public Module DataForPivotTable
     ' the period data is being displayed for
     Function PivotSQLTitles(ByVal StartDate As Date, ByVal EndDate As Date, ByVal PeriodType As ENUM_PERIOD, _
             Optional ByVal sField As String = "tempAmount") As String
-        Dim alTitles As New Collections.ArrayList
+        Dim alTitles As New System.Collections.ArrayList
 
         ' SQLTitles fills alTitles, and each entry becomes one term of the sum below.
         SQLTitles(alTitles, StartDate, EndDate, PeriodType, True, "priod")

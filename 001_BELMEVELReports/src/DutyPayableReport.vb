@@ -54,6 +54,11 @@ Public Class DutyPayableReport
     Public Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
     End Sub
 
+    ''' <summary>Rebuilds the report (IReport).</summary>
+    Public Sub RefreshReport(ByVal sender As Object) Implements IReportForm.RefreshReport
+        UpdateReport()
+    End Sub
+
     Public Sub UpdateReport() Implements IReportForm.UpdateReport
     End Sub
 

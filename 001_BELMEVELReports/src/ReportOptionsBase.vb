@@ -104,20 +104,20 @@ Public Class ReportOptionsBase
 	''' <summary>
 	''' Does nothing at this level; any reset behaviour comes from overrides.
 	''' </summary>
-	Public Overridable Sub Reset()
+	Public Overridable Sub Reset() Implements IDisplayOptions.Reset
 	End Sub
 
 	''' <summary>
 	''' Reads the same field as CurrencySymbol.
 	''' </summary>
-	Public Function x() As String Implements IDisplayOptions.x
+	Public Function x() As String
 		Return Me.mCurrencySymbol
 	End Function
 
 	''' <summary>
 	''' Writes the same field as CurrencySymbol.
 	''' </summary>
-	Public Sub x(ByVal value As String) Implements IDisplayOptions.x
+	Public Sub x(ByVal value As String)
 		Me.mCurrencySymbol = value
 	End Sub
 End Class

@@ -53,6 +53,11 @@ Public Class StockLedgerForCaptiveUse
 
     End Sub
 
+    ''' <summary>Rebuilds the report (IReport).</summary>
+    Public Sub RefreshReport(ByVal sender As Object) Implements IReportForm.RefreshReport
+        UpdateReport()
+    End Sub
+
     Public Sub UpdateReport() Implements IReportForm.UpdateReport
 
     End Sub

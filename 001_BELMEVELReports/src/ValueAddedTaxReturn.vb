@@ -248,7 +248,7 @@ Public Class frmValueAddedTaxReturn
     Public Sub ResizeToFit() Implements BELMEVEL.IReportForm.ResizeToFit
     End Sub
 
-    Public Sub UpdateReport() Implements BELMEVEL.ICustomizable.UpdateReport
+    Public Sub UpdateReport() Implements BELMEVEL.IReportForm.UpdateReport
     End Sub
 
 

@@ -168,7 +168,7 @@ Imports Syncfusion.Windows.Forms.Grid
     End Sub
     Public Sub ResizeToFit() Implements BELMEVEL.IReportForm.ResizeToFit
     End Sub
-    Public Sub UpdateReport() Implements BELMEVEL.ICustomizable.UpdateReport
+    Public Sub UpdateReport() Implements BELMEVEL.IReportForm.UpdateReport
     End Sub
     Public Function GetReportTitle() As String Implements BELMEVEL.IReportForm.GetReportTitle
     End Function

@@ -256,7 +256,7 @@ Public Class YearEndProcess
     End Sub
 #End Region
 #Region "Update Closing Balanceof Ledgers"
-    Public Sub UpdateLedgersClosingBalance() Implements IYearEndProcess.UpdateLedgersClosingBalance
+    Public Sub UpdateLedgersClosingBalance()
 
 
     End Sub
@@ -381,7 +381,7 @@ Public Class YearEndProcess
 
 
 #Region " Update ExchangeRate "
-    Public Sub UpdateExchangeRate(ByVal isDataExist As Boolean) Implements IYearEndProcess.UpdateExchangeRate
+    Public Sub UpdateExchangeRate(ByVal isDataExist As Boolean)
 
     End Sub
 #End Region

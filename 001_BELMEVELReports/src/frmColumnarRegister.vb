@@ -141,7 +141,7 @@ Partial Public Class frmColumnarRegister
 
 #Region "Methods"
 
-    Public Sub Customize() Implements ICustomizable.Customize
+    Public Sub Customize()
         MyBase.Customize()
     End Sub
 

@@ -141,7 +141,7 @@ Imports BELMEVEL.Reports.Dialogs
     Private Sub grdGT_LeftColChanged(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.Grid.GridRowColIndexChangedEventArgs) Handles grdGT.LeftColChanged
 
     End Sub
-    Public Sub RefreshReport(ByVal sender As Object) Implements ICustomizable.RefreshReport
+    Public Sub RefreshReport(ByVal sender As Object) Implements IReportForm.RefreshReport
 
     End Sub
 

@@ -85,7 +85,7 @@ Imports BELMEVEL.ColorScheme
     Private Sub grd_CellDoubleClick(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.Grid.GridCellClickEventArgs) Handles grd.CellDoubleClick
 
     End Sub
-    Public Sub RefreshReport(ByVal sender As Object) Implements ICustomizable.RefreshReport
+    Public Sub RefreshReport(ByVal sender As Object) Implements IReportForm.RefreshReport
 
     End Sub
     ''' <summary>

@@ -259,7 +259,7 @@ Imports CSLCommon.Interface
         SQLHelper.ExecuteNonQuery(str)
     End Sub
 
-    Public Sub UpdateReport() Implements BELMEVEL.ICustomizable.UpdateReport
+    Public Sub UpdateReport() Implements BELMEVEL.IReportForm.UpdateReport
         RefreshReport(Me)
     End Sub
 

@@ -33,14 +33,14 @@ Imports DataReports.DataEntry
        ''' throws.
        ''' </summary>
        Dim iArLevel() As Integer '------- stores which lavel you are at
-       Dim dicExpand As Collections.Hashtable '- store group id against expand level
-       Dim dicGrpAmount As Collections.Hashtable '- store group amount against groupid
+       Dim dicExpand As System.Collections.Hashtable '- store group id against expand level
+       Dim dicGrpAmount As System.Collections.Hashtable '- store group amount against groupid
        ''' <summary>
        ''' These Hashtables, like the two above, return Nothing for a missing key. Add throws on a
        ''' key already present, while assigning through the indexer overwrites.
        ''' </summary>
-       Dim dicGrpInterest As Collections.Hashtable
-       Dim dicLedgerInterest As Collections.Hashtable
+       Dim dicGrpInterest As System.Collections.Hashtable
+       Dim dicLedgerInterest As System.Collections.Hashtable
        ''' <summary>
        ''' In VB one As clause types every name in the list, so all six are Decimal and each starts
        ''' at zero.
@@ -51,7 +51,7 @@ Imports DataReports.DataEntry
        ''' All five names share the one As clause, so each is a StringCollection. Each stays
        ''' Nothing until created.
        ''' </summary>
-       Dim colNav, colNavGT, colNavForward, colNavGTForward, colCustomization As Collections.Specialized.StringCollection
+       Dim colNav, colNavGT, colNavForward, colNavGTForward, colCustomization As System.Collections.Specialized.StringCollection
        Dim AllLedgers As Boolean
        Dim IdLedgers As String
 

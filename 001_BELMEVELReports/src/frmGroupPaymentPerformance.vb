@@ -33,14 +33,14 @@ Imports BELMEVEL.Common.FuncAccount2
     ''' The three Hashtables return Nothing for a missing key. Add throws on a duplicate key, while
     ''' the indexer overwrites.
     ''' </summary>
-    Dim dicExpand As Collections.Hashtable '- store group id against expand level
-    Dim dicFormula As Collections.Hashtable '- store ledgername, criteria id, criteria me1 and me2 against ledgerid
-    Dim dicActuals As Collections.Hashtable '- store actuals level columns against group id
+    Dim dicExpand As System.Collections.Hashtable '- store group id against expand level
+    Dim dicFormula As System.Collections.Hashtable '- store ledgername, criteria id, criteria me1 and me2 against ledgerid
+    Dim dicActuals As System.Collections.Hashtable '- store actuals level columns against group id
     Dim lNav As Integer
     ''' <summary>
     ''' One As clause types all five names as StringCollection. Each stays Nothing until created.
     ''' </summary>
-    Dim colNav, colNavGT, colNavForward, colNavGTForward, colCustomization As Collections.Specialized.StringCollection
+    Dim colNav, colNavGT, colNavForward, colNavGTForward, colCustomization As System.Collections.Specialized.StringCollection
     ''' <summary>
     ''' Starts as Nothing, not an empty string, until assigned.
     ''' </summary>

@@ -130,7 +130,7 @@ Public Class frmLedgerInterest
 
 #End Region
 
-    Private Sub IReportForm_Preview() Implements IReportForm.Preview
+    Private Sub IReportForm_Preview()
 
     End Sub
 

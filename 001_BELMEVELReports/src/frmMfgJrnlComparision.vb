@@ -600,6 +600,11 @@ Public Class frmMfgJrnlComparision
 
     End Sub
 
+    ''' <summary>Rebuilds the report (IReport).</summary>
+    Public Sub RefreshReport(ByVal sender As Object) Implements BELMEVEL.IReportForm.RefreshReport
+        UpdateReport()
+    End Sub
+
     Public Sub UpdateReport() Implements BELMEVEL.IReportForm.UpdateReport
 
     End Sub

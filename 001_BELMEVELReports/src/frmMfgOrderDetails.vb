@@ -506,7 +506,7 @@ Partial Public Class frmMfgOrderDetails
     ''' <param name="iUserTabIndex">If multiple UserFields tab are present then this index tells which tab has to be activated.</param>
     ''' <param name="selectControl">Reference to the control to be selected.</param>
     ''' <remarks></remarks>
-    Public Sub ShowCustomize(ByVal eTab As eTabIndex, Optional ByVal iUserTabIndex As Int32 = 0, Optional ByRef selectControl As Object = Nothing) Implements IWindowID.ShowCustomize
+    Public Sub ShowCustomize(ByVal eTab As eTabIndex, Optional ByVal iUserTabIndex As Int32 = 0, Optional ByRef selectControl As Object = Nothing) Implements IReportForm.ShowCustomize
     End Sub
     Public Function GetDateRange() As String Implements IReportForm.GetDateRange
     End Function
@@ -533,6 +533,11 @@ Partial Public Class frmMfgOrderDetails
     End Sub
     Public Overloads Sub SetParam(Optional ByVal fileName As String = "")
     End Sub
+    ''' <summary>Rebuilds the report (IReport).</summary>
+    Public Sub RefreshReport(ByVal sender As Object) Implements IReportForm.RefreshReport
+        UpdateReport()
+    End Sub
+
     Public Sub UpdateReport() Implements IReportForm.UpdateReport
     End Sub
 

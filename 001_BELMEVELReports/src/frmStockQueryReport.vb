@@ -59,7 +59,7 @@ Partial Public Class frmStockQueryReport
 	End Sub
 	Private Sub ClearDataInCols()
 	End Sub
-	Private Function IReportForm_GetDefaultExportFileName() As String Implements Global.BELMEVEL.IReportForm.GetDefaultExportFileName
+	Private Function IReportForm_GetDefaultExportFileName() As String
 	End Function
 
 	Private Function IReportForm_GetReportTitle() As String Implements Global.BELMEVEL.IReportForm.GetReportTitle

@@ -105,13 +105,13 @@ Public Class frmVoucherExtract
 	Public Function GetWindowID() As String Implements IWindowID.GetWindowID
 	End Function
 
-	Public Sub _Preview() Implements IReportForm._Preview
+	Public Sub _Preview()
 	End Sub
 
 #End Region
 
 
-	Public Sub _ShowExportDialog() Implements IReportForm._ShowExportDialog
+	Public Sub _ShowExportDialog()
 	End Sub
 
 	''' <summary>
