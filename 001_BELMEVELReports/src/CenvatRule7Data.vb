@@ -1,7 +1,7 @@
 Imports BELMEVEL.Reports.Collection.ExciseMfg.CenvatRule7
 Imports BELMEVEL.Transaction
 Imports BELMEVEL.Reports.Data
-Imports BELMEVEL.Reports.Data.IReportData
+Imports IReportData
 Imports System.Data
 Imports System.Data.SqlClient
 Imports BELMEVEL.Reports.SmartList.ComboData
@@ -11,7 +11,7 @@ Imports BELMEVEL.Reports.SmartList.ComboData
 ''' input-goods and capital-goods forms of the report apart.
 ''' </summary>
 Public Class CenvatRule7Data
-    Implements BELMEVEL.Reports.Data.IReportData
+    Implements IReportData
     ''' <summary>
     ''' Held as ParamCENVATRule7, while the Options property passes values as Object through
     ''' IReportData.
@@ -33,11 +33,11 @@ Public Class CenvatRule7Data
         Return Nothing
     End Function
 
-    Public Function GetData() As Object Implements BELMEVEL.Reports.Data.IReportData.GetData
+    Public Function GetData() As Object Implements IReportData.GetData
         Return Nothing
     End Function
 
-    Public Property Options() As Object Implements BELMEVEL.Reports.Data.IReportData.Options
+    Public Property Options() As Object Implements IReportData.Options
         Get
             Return Nothing
         End Get

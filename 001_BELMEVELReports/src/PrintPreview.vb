@@ -6,11 +6,11 @@ Imports BELMEVEL.UI.Controls
 
 Partial Public Class frmPrintPreview
     Inherits System.Windows.Forms.Form
-    Private pd As GridPrintAtLocDocument
+    Private pd As UI.GridPrintAtLocDocument
     Public Event Done(ByVal sender As Object)
     Public grd As GridControlBase
     Public ReportName As String
-    Public Settings As ReportPrintSettings
+    Public Settings As PrintPageSettings
     Private userEnteredTopMargin As Single
     Private ps As PrintPageSettings
 

@@ -479,7 +479,7 @@ End Class
 ''' <remarks></remarks>
 <Serializable()> _
 Public Class IssueSalesTaxFormsLetter
-    Inherits PendingSalesTaxFormsLetter
+    Inherits BaseWordExport
 
 #Region "Constructor"
     ''' <summary>

@@ -63,7 +63,7 @@ Public Class StockQueryData
 	''' rows is created up front and is the value returned, so the result is never Nothing. With
 	''' no batches it is an empty collection.
 	''' </summary>
-	Public Function GetBatchRows(ByVal v As BELMEVEL.StockValuation.ValuationMethodFactory, ByVal groups As Group, ByVal method As BELMEVEL.StockValuation.eValuationMethod) As Collection.StockQuery.GodownBatchRowCollection
+	Public Function GetBatchRows(ByVal v As BELMEVEL.StockValuation.ValuationMethodFactory, ByVal groups As Syncfusion.Grouping.Group, ByVal method As BELMEVEL.StockValuation.eValuationMethod) As Collection.StockQuery.GodownBatchRowCollection
 		Dim rows As New Collection.StockQuery.GodownBatchRowCollection
 		Dim row As Collection.StockQuery.BatchNameRow
 		Dim bVal As Boolean

@@ -115,7 +115,7 @@ Public Class StockSummaryData
 	''' GetBatchRows below.
 	''' </summary>
 	Private Function GetBatchRows( _
-	  ByVal groups As Group, ByVal itemID As Integer) As Collection.StockSummary.RowCollection
+	  ByVal groups As Syncfusion.Grouping.Group, ByVal itemID As Integer) As Collection.StockSummary.RowCollection
 		Return Nothing
 	End Function
 

@@ -362,7 +362,7 @@ Partial Public Class frmBankReconcilation
     ''' <summary>
     ''' With no options supplied, a fresh ParamDayBook is used.
     ''' </summary>
-    Public Overloads Sub SetParam(Optional ByVal fileName As String = "") Implements IWindowsForm.SetParam
+    Public Overloads Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
         SetParam1(New ParamDayBook)
     End Sub
 

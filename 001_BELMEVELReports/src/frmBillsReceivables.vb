@@ -295,7 +295,7 @@ Partial Public Class frmBillsReceivables
 #End Region
 
 #Region "ReportForm Interface Implementation"
-    Public Overloads Sub SetParam(Optional ByVal fileName As String = "") Implements IWindowsForm.SetParam
+    Public Overloads Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
         ' With no options supplied, a fresh ParamBillsReceivables is passed to the Object
         ' overload.
         SetParam(New ParamBillsReceivables)

@@ -86,7 +86,7 @@ Public Class frmVoucherExtract
 	End Sub
 
 #Region " UpdatePeriodMenu implementation "
-	Public Sub RefreshReport(ByVal sender As Object) Implements IRefreshable.RefreshReport
+	Public Sub RefreshReport(ByVal sender As Object) Implements IReportForm.RefreshReport
 	End Sub
 #End Region
 
@@ -124,7 +124,7 @@ Public Class frmVoucherExtract
 	Public Sub SetParam(ByVal Options As Object) Implements IReportForm.SetParam
 	End Sub
 
-	Public Sub ResizeToFit() Implements IResizableComponent.ResizeToFit
+	Public Sub ResizeToFit() Implements IReportForm.ResizeToFit
 	End Sub
 
 	Public Sub UpdateReport() Implements IReportForm.UpdateReport
