@@ -9,7 +9,7 @@ Imports Syncfusion.Windows.Forms
 Imports Syncfusion
 <ColorScheme(ENUM_COLORSCHEME.Fuchsia)> _
 Public Class frmVoucher
-    Inherits BELMEVEL.frmVoucherBase
+    Inherits frmVoucherBase
     Implements ITransaction, BELMEVEL.ITrackFeatures, IShortcutKeys, BELMEVEL.IWindowID
 
 #Region "Private Constants"
@@ -181,7 +181,7 @@ Public Class frmVoucher
         End Set
     End Property
 
-    Private ReadOnly Property GetDrCrDataSource() As Collections.Specialized.StringCollection
+    Private ReadOnly Property GetDrCrDataSource() As System.Collections.Specialized.StringCollection
         Get
             Return Nothing
         End Get
@@ -351,7 +351,7 @@ Public Class frmVoucher
     ''' Handles attaches this method to balloon.Click when the form is constructed, so balloon must
     ''' remain a WithEvents member.
     ''' </summary>
-    Private Sub balloon_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles balloon.Click
+    Private Sub balloon_Click(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
 
 #End Region
