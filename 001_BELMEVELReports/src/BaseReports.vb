@@ -34,6 +34,12 @@ Public Class BaseReports
     End Property
     Private mActiveGrid As GridControl
 
+    ''' <summary>The report's main grid and its grand-total grid, when the designer names them.</summary>
+    Protected WithEvents gcBase As GridExtensions.BaseGrid
+    Protected WithEvents gcGT As GridExtensions.BaseGrid
+    ''' <summary>Builds the report's data off the screen thread.</summary>
+    Protected WithEvents BackgroundReportWorker As New System.ComponentModel.BackgroundWorker
+
     Public Sub New()
     End Sub
 

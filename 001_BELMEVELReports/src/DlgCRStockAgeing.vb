@@ -195,7 +195,7 @@ Partial Public Class DlgCRStockAgeing
         End If
     End Sub
 
-    Private Sub grd_ValidateCellOnLostFocus(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer) Handles grd.ValidateCellOnLostFocus2
+    Private Sub grd_ValidateCellOnLostFocus(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer) Handles grd.ValidateCellOnLostFocus
         If rowIndex < 0 Then
             Exit Sub
         End If

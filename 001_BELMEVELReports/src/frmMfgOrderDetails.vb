@@ -531,7 +531,7 @@ Partial Public Class frmMfgOrderDetails
         GetData()
 
     End Sub
-    Public Overloads Sub SetParam(Optional ByVal fileName As String = "")
+    Public Overloads Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
     End Sub
     ''' <summary>Rebuilds the report (IReport).</summary>
     Public Sub RefreshReport(ByVal sender As Object) Implements IReportForm.RefreshReport

@@ -254,7 +254,7 @@ Partial Public Class frmPL
 
 #Region " IWindowID Interface "
 
-    Public Function GetWindowID() As String
+    Public Function GetWindowID() As String Implements IWindowID.GetWindowID
         Return Nothing
     End Function
 

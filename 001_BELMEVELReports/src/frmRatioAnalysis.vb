@@ -222,7 +222,7 @@ Public Class frmRatioAnalysis
 
 #Region " IWindowID Interface "
 
-    Public Function GetWindowID() As String
+    Public Function GetWindowID() As String Implements IWindowID.GetWindowID
         Return Nothing
     End Function
 

@@ -114,7 +114,7 @@ Partial Public Class frmStockQueryReport
 	Public Sub UpdateReport() Implements Global.BELMEVEL.IReportForm.UpdateReport
 	End Sub
 
-	Public Function GetReportTitle() As String Implements Global.BELMEVEL.IReport.GetReportTitle
+	Public Function GetReportTitle() As String
 
 	End Function
 

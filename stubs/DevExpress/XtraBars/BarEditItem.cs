@@ -9,7 +9,13 @@ namespace DevExpress.XtraBars
     {
         public RepositoryItem Edit { get; set; }
         public int EditHeight { get; set; }
-        public object EditValue { get; set; }
+        private object editValue;
+        public object EditValue
+        {
+            get { return editValue; }
+            set { if (Equals(editValue, value)) return; editValue = value; EditValueChanged?.Invoke(this, System.EventArgs.Empty); }
+        }
+        public event System.EventHandler EditValueChanged;
 
         protected internal override ToolStripItem CreateToolStripItem()
         {

@@ -24,6 +24,7 @@ namespace DevExpress.XtraTreeList
 
         public event CustomDrawNodeCellEventHandler CustomDrawNodeCell;
         public event GetStateImageEventHandler GetStateImage;
+        public event GetCustomNodeCellStyleEventHandler NodeCellStyle;
 
         public Nodes.TreeListNode FocusedNode
         {
@@ -64,6 +65,16 @@ namespace DevExpress.XtraTreeList
                 if (!string.IsNullOrEmpty(ParentFieldName)) byKey.TryGetValue(System.Convert.ToString(r[ParentFieldName]), out parent);
                 if (parent != null && parent != node) parent.Nodes.Add(node); else Nodes.Add(node);
             }
+            if (NodeCellStyle != null)
+                foreach (Nodes.TreeListNode node in byKey.Values)
+                {
+                    var style = new GetCustomNodeCellStyleEventArgs(node, new Columns.TreeListColumn { FieldName = textField }, new DevExpress.Utils.AppearanceObject());
+                    style.Appearance.ForeColor = node.ForeColor;
+                    style.Appearance.Font = node.NodeFont;
+                    NodeCellStyle(this, style);
+                    node.ForeColor = style.Appearance.ForeColor;
+                    node.NodeFont = style.Appearance.Font;
+                }
         }
 
         public void BeginInit() { }

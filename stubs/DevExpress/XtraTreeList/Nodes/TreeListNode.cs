@@ -18,5 +18,6 @@ namespace DevExpress.XtraTreeList.Nodes
         }
 
         public int StateImageIndex { get; set; } = -1;
+        public bool HasChildren { get { return Nodes.Count > 0; } }
     }
 }
