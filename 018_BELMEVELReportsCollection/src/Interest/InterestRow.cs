@@ -58,6 +58,17 @@ namespace BELMEVEL.Reports.Collection.Interest
       get { return mName; }
     }
 
+    /// <summary>The line's caption.</summary>
+    public string strDescription { get; set; }
+
+    GroupRowCollection mRows;
+    /// <summary>The group lines under this line, made on first use.</summary>
+    public GroupRowCollection Rows
+    {
+      set { mRows = value; }
+      get { return mRows ?? (mRows = new GroupRowCollection()); }
+    }
+
     /// <summary>
     /// This is typed as the concrete collection rather than an interface, so only that class or a
     /// subclass can be assigned. It stays null until it is set.
