@@ -28,5 +28,16 @@ namespace DevExpress.XtraReports.UI
         public bool KeepTogether { get; set; }
         public bool Visible { get; set; } = true;
         public List<XRControl> Controls { get; } = new List<XRControl>();
+        public double Weight { get; set; } = 1;
+        public StylePriority StylePriority { get; } = new StylePriority();
+        public TextAlignment TextAlignment { get; set; }
+        public Size Size { get { return Size.Round(SizeF); } set { SizeF = value; } }
+        public Point Location { get { return Point.Round(new PointF(LocationFloat.X, LocationFloat.Y)); } set { LocationFloat = new PointFloat(value.X, value.Y); } }
+        public bool Multiline { get; set; }
+        public bool WordWrap { get; set; } = true;
+        public bool CanGrow { get; set; } = true;
+        public bool CanShrink { get; set; }
+        public XRControlScripts Scripts { get; } = new XRControlScripts();
+        public BrickStringFormat StringFormat { get; set; }
     }
 }

@@ -16,5 +16,10 @@ namespace DevExpress.XtraReports.UI
         public float BorderWidth { get; set; }
         public BorderSide Borders { get; set; }
         public PaddingInfo Padding { get; set; }
+        public StyleUsing StyleUsing { get; } = new StyleUsing();
+        public float Dpi { get; set; } = 100f;
+        public BorderDashStyle BorderDashStyle { get; set; }
+        public TextAlignment TextAlignment { get; set; }
+        public bool Multiline { get; set; }
     }
 }

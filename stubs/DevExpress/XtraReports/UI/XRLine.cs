@@ -3,5 +3,6 @@ namespace DevExpress.XtraReports.UI
 {
     public class XRLine : XRControl
     {
+        public System.Drawing.Drawing2D.DashStyle LineStyle { get; set; }
     }
 }

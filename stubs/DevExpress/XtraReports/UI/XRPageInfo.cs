@@ -5,5 +5,6 @@ namespace DevExpress.XtraReports.UI
     public class XRPageInfo : XRControl
     {
         public string Format { get; set; }
+        public DevExpress.XtraPrinting.PageInfo PageInfo { get; set; }
     }
 }
