@@ -211,5 +211,6 @@ Public Class ParamMfgJrnlComparision
         End Set
     End Property
 
+    Public Property Display_Date_Range As Object
 End Class
 #End Region

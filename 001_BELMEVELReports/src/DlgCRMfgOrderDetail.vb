@@ -86,4 +86,8 @@ Public Class ParamMfgProcessOrderDetails
             mWid = Value
         End Set
     End Property
+    Public Property DispCurrencyFormatter As Object
+    Public Property DispNumericFormatter As Object
+    Public Property ReportType As Object
+    Public Property TotalQuantityProduced As String
 End Class

@@ -18,4 +18,8 @@ Public Class ParamBalanceSheet
     Public Property ColumnID As String Implements IParamBalanceSheet.ColumnID
     Public Property TotalColumnID As Boolean Implements IParamBalanceSheet.TotalColumnID
     Public Property ShowTotalColumn As Boolean Implements IParamBalanceSheet.ShowTotalColumn
+    Public Property Alignment As Object
+    Public Property Detailed As Boolean
+    Public Property ShowAsLiability As Boolean
+    Public Property iValType As Integer
 End Class

@@ -35,4 +35,19 @@ Public Class ParamBillsReceivables
     Public Property MethodOfAging As eAgeingAnalysis Implements IParamBillsReceivables.MethodOfAging
     Public Property Period As Integer(,) Implements IParamBillsReceivables.Period
     Public Property IsTDSReport As Boolean Implements IParamBillsReceivables.IsTDSReport
+    Public Property Ageing As Object
+    Public Property DefCurrency As Object
+    Public Property [From] As Object
+    Public Property IRateOfInterest As Object
+    Public Property LedgerName As String
+    Public Property [To] As Object
+    Public Property lstDurationRanges As Object
+    Public Property sLedgerId As String
+    Public Property strCostCenterID As Object
+    Public Property strHorFromDate As Object
+    Public Property strHorReportName As String
+    Public Property strHorToDate As Object
+    Public Property strLedgerXML As Object
+    Public Property strTransFilterXml As Object
+    Public Property strWindowID As Object
 End Class

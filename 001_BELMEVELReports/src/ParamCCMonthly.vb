@@ -21,4 +21,9 @@ Public Class ParamCCMonthly
     Public Property FromJobWorkAnalysis As Boolean Implements IParamCCMonthly.FromJobWorkAnalysis
     Public Property IsStockItemWise As Boolean Implements IParamCCMonthly.IsStockItemWise
     Public Property StockItemID As Integer Implements IParamCCMonthly.StockItemID
+    Public Property CostCentre As String
+    Public Property Periodicity As String
+    Public Property ShowClosingBalance As Boolean
+    Public Property ShowNettTransaction As Boolean
+    Public Property ShowPercentage As Boolean
 End Class

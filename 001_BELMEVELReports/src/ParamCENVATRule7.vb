@@ -19,4 +19,5 @@
     Public Overrides Sub Reset()
 
     End Sub
+    Public Property PrintArea As Object
 End Class

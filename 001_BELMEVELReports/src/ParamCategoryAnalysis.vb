@@ -17,4 +17,9 @@ Public Class ParamCategoryAnalysis
     Public Property ShowDetailed As Boolean Implements IParamCategoryAnalysis.ShowDetailed
     Public Property ItemsUnderGroup As Boolean Implements IParamCategoryAnalysis.ItemsUnderGroup
     Public Property AnalysisBy As eAnalysisBy Implements IParamCategoryAnalysis.AnalysisBy
+    Public Property OptionID As Object
+    Public Property ReportName As String
+    Public Property ShowQuantities As Boolean
+    Public Property ShowRates As Boolean
+    Public Property ShowValues As Boolean
 End Class

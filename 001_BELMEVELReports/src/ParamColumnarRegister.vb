@@ -205,5 +205,8 @@ Public Class ParamColumnarRegister
     End Sub
 #End Region
 
+    Public Property DateRange As Date
+    Public Property GridMergeOrder As Object
+    Public Property WindowID As Object
 End Class
 #End Region

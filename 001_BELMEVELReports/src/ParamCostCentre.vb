@@ -18,4 +18,13 @@ Public Class ParamCostCentre
     Public Property ShowDetailed As Boolean Implements IParamCostCentre.ShowDetailed
     Public Property ExpandToAllLevel As Boolean Implements IParamCostCentre.ExpandToAllLevel
     Public Property FromJobWorkAnalysis As Boolean Implements IParamCostCentre.FromJobWorkAnalysis
+    Public Property CostCentre As String
+    Public Property Cost_ID As String
+    Public Property chkCloseBal As Boolean
+    Public Property chkDetailed As Boolean
+    Public Property chkExpandToAllLevel As String
+    Public Property chkNettTrans As Boolean
+    Public Property chkOpenBal As String
+    Public Property chkPercent As Boolean
+    Public Property chkTrans As String
 End Class

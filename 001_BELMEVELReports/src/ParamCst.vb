@@ -84,4 +84,6 @@ Public Class ParamCst
         ShowAllVouchers = True
     End Sub
 
+    Public Property cboFormType As String
+    Public Property chkAll As String
 End Class

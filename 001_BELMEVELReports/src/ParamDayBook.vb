@@ -553,4 +553,20 @@ Public Class ParamDayBook
             mShowLineBalance = value
         End Set
     End Property
+    Public Property ClassID As Object
+    Public Property CustomPeriodID As Object
+    Public Property DayBookAccKey As Object
+    Public Property DefCurrency As Object
+    Public Property FromDate As Object
+    Public Property Reconcilie As Boolean
+    Public Property ToDate As Object
+    Public Property sWindowID As Object
+    Public Property strCostCenterID As Object
+    Public Property strHorFromDate As Object
+    Public Property strHorReportName As String
+    Public Property strHorToDate As Object
+    Public Property strLedgerID As String
+    Public Property strLedgerXML As Object
+    Public Property strTransFilterXml As Object
+    Public Property strWindowID As Object
 End Class

@@ -28,4 +28,7 @@ Public Class ParamDepreciation
         MyBase.Reset()
     End Sub
 
+    Public Property BeginDate As Date
+    Public Property DateRange As Date
+    Public Property LedgerID As String
 End Class

@@ -18,4 +18,7 @@ Public Class ParamJobWorkAnalysis
     Public Property TotalColumnID As Boolean Implements IParamJobWorkAnalysis.TotalColumnID
     Public Property ShowTotalColumn As Boolean Implements IParamJobWorkAnalysis.ShowTotalColumn
     Public Property AutoColGroup As Integer Implements IParamJobWorkAnalysis.AutoColGroup
+    Public Property Group1Order As Object
+    Public Property Group2Order As Object
+    Public Property Group3Order As Object
 End Class

@@ -49,6 +49,7 @@ Public Class ParamLedgerInterest
         Me.mIsOverrideParam = False
         Me.mOverrideAdvInterest = False
     End Sub
+    Public Property LedgerName As String
 End Class
 
 #End Region

@@ -231,4 +231,11 @@ Public Class ParamLedgerMonthlySummary
 
 #End Region
 
+    Public Property LedgerName As String
+    Public Property Periodicity As String
+    Public Property chkAverage As Boolean
+    Public Property chkCloseBal As Boolean
+    Public Property chkHighLow As Boolean
+    Public Property chkNettTrans As Boolean
+    Public Property chkPercent As Boolean
 End Class

@@ -9,4 +9,6 @@ Public Class ParamLedgerPaymentPerformance
 
     Public Property LedgerID As Integer Implements IParamLedgerPaymentPerformance.LedgerID
     Public Property ShowDetailed As Boolean Implements IParamLedgerPaymentPerformance.ShowDetailed
+    Public Property Detailed As Boolean
+    Public Property LedgerName As String
 End Class

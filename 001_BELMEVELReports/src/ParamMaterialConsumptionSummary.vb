@@ -95,4 +95,6 @@ Public Class ParamMaterialConsumptionSummary
         MyBase.Reset()
     End Sub
 
+    Public Property Detailed As Boolean
+    Public Property JobName As String
 End Class

@@ -11,4 +11,8 @@ Public Class ParamMonthlyFundFlow
     Public Property GroupID As Boolean Implements IParamMonthlyFundFlow.GroupID
     Public Property MonthlyGroupFundFlow As Boolean Implements IParamMonthlyFundFlow.MonthlyGroupFundFlow
     Public Property ShowAverage As Boolean Implements IParamMonthlyFundFlow.ShowAverage
+    Public Property BucketType As Integer
+    Public Property PeriodEndDate As Object
+    Public Property PeriodStartDate As Object
+    Public Property bAverage As Boolean
 End Class

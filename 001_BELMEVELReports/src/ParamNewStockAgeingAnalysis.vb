@@ -13,4 +13,16 @@ Public Class ParamNewStockAgeingAnalysis
     Public Property AgeingStyle As String Implements IParamNewStockAgeingAnalysis.AgeingStyle
     Public Property Period As Integer(,) Implements IParamNewStockAgeingAnalysis.Period
     Public Property ShowAmount As Boolean Implements IParamNewStockAgeingAnalysis.ShowAmount
+    Public Property AsonDate As Object
+    Public Property Criteria As Object
+    Public Property Item As String
+    Public Property ItemGroup As Object
+    Public Property SystemQueryAppName As Object
+    Public Property SystemQueryGraphs As Object
+    Public Property SystemQueryGraphsByValues As Object
+    Public Property SystemQueryGroups As Object
+    Public Property bDisplayAmount As Boolean
+    Public Property bDisplayExpiredItems As Boolean
+    Public Property sAgeingCatgories As Object
+    Public Property sSelectedAgeingStyle As Object
 End Class

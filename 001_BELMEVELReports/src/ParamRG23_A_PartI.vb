@@ -23,4 +23,5 @@
     mStockItemID = 0
   End Sub
 
+    Public Property StockBrand As Object
 End Class

@@ -17,4 +17,5 @@ Imports BELMEVEL.DAL
 		' After Reset the stock item filter holds -1 rather than any item ID.
 		Me.StockItemID = -1
 	End Sub
+    Public Property StockBrand As Object
 End Class

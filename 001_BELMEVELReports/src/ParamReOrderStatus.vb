@@ -73,4 +73,5 @@ Imports NORSAVANUtil = NORSAVANCommon.Utility
         Me.mBrandID = Value_Unspecified
 
     End Sub
+    Public Property BrandOrGroup As Boolean
 End Class

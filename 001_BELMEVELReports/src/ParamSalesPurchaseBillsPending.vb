@@ -127,4 +127,5 @@ Imports NORSAVANGinv = NORSAVANGinv.Constants
         Me.mGodownID = Value_Unspecified
 
     End Sub
+    Public Property ReportHeader As Object
 End Class

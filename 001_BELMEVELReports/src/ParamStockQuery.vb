@@ -47,4 +47,13 @@
 	''' </summary>
 	Public Overrides Sub Reset()
 	End Sub
+    Public Property IsShowAliasesOfStockItem As Boolean
+    Public Property IsShowItemOfSameGroup As Boolean
+    Public Property IsShowRemarks As Boolean
+    Public Property cboAppName As Integer
+    Public Property cboStkItemName As Object
+    Public Property cboStockItem As Integer
+    Public Property chartSetting As Integer
+    Public Property dateRangeSetting As Integer
+    Public Property gtextFont As Integer
 End Class

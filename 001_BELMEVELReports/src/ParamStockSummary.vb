@@ -319,4 +319,32 @@ Public Class ParamStockSummary : Inherits ReportOptionsBase : Implements IParamS
 
 #End Region
 
+    Public Property AppStkItemName As String
+    Public Property AppearanceOfStockItemNames As Object
+    Public Property ConvertVoucherAlt As Object
+    Public Property DetClosingStock As Object
+    Public Property DetDr_CrDetails As Object
+    Public Property DetGoodInwards As Object
+    Public Property DetGoodOutwards As Object
+    Public Property DetOpeningStock As Object
+    Public Property DetQty As Object
+    Public Property DetRates As Object
+    Public Property DetValue As Object
+    Public Property FIFO As Object
+    Public Property Group As String
+    Public Property IsAllItems As Boolean
+    Public Property IsExpand As Boolean
+    Public Property IsShowQty As Boolean
+    Public Property IsSolved As Boolean
+    Public Property LIFOAvg As Object
+    Public Property LastIFOPeriodic As Object
+    Public Property ShowAsConsumption As Object
+    Public Property ShowHighLowBalances As Object
+    Public Property ShowInAltUnits As Object
+    Public Property ShowSummaryDetails As Object
+    Public Property ShowWtAvgDet As Object
+    Public Property Source As Object
+    Public Property StockGroupID As Object
+    Public Property UOMVOUCHER As Object
+    Public Property Unit As Object
 End Class

@@ -28,4 +28,11 @@ Public Class ParamStockVoucher
     Public Property CalledFromIMS As Boolean Implements IParamStockVoucher.CalledFromIMS
     Public Property CalledFromStockAgeingAnalysis As Boolean Implements IParamStockVoucher.CalledFromStockAgeingAnalysis
     Public Property UnitForCalculation As StockValuation.UnitForCalculation Implements IParamStockVoucher.UnitForCalculation
+    Public Property FromDate As Object
+    Public Property ReportName As String
+    Public Property ShowConsumed As Object
+    Public Property ShowDetailed As Boolean
+    Public Property ToDate As Object
+    Public Property TotalColumnID As Boolean
+    Public Property WindowID As Object
 End Class

@@ -91,4 +91,5 @@ Public Class ParamVoucherRegister
     Public Overrides Sub Reset()
 
     End Sub
+    Public Property Simplify As Object
 End Class

@@ -120,4 +120,22 @@ Public Class ReportOptionsBase
 	Public Sub x(ByVal value As String)
 		Me.mCurrencySymbol = value
 	End Sub
+	''' <summary>
+	''' A deep copy of the options (through binary serialization, so every field must be
+	''' serializable); a dialog edits the copy and the report keeps its own until OK.
+	''' </summary>
+	Public Function Clone() As Object
+		Dim bf As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
+		Using st As New System.IO.MemoryStream
+			bf.Serialize(st, Me)
+			st.Position = 0
+			Return bf.Deserialize(st)
+		End Using
+	End Function
+
+	''' <summary>The same deep copy as Clone.</summary>
+	Public Function GetClone() As Object
+		Return Clone()
+	End Function
+
 End Class

@@ -261,4 +261,7 @@ End Class
     End Sub
 
 
+    Public Property CustomPeriodID As Object
+    Public Property ToDate As Object
+    Public Property fromDate As Object
 End Class

@@ -147,5 +147,6 @@ End Class
     End Sub
 
 
+    Public Property sWindowID As Object
 End Class
 #End Region

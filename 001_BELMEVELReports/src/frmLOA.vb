@@ -231,4 +231,6 @@ Public Class ParamLOA
     Public Sub New()
         MyBase.New()
     End Sub
+    Public Property OptionID As Object
+    Public Property ReportName As String
 End Class

@@ -197,4 +197,6 @@ Public Class ParamLedgerForexGainLoss
     Public Overrides Sub Reset()
         MyBase.Reset()
     End Sub
+    Public Property OptionID As Object
+    Public Property ReportName As String
 End Class

@@ -483,6 +483,8 @@ End Class
     Public Overrides Sub Reset()
 
     End Sub
+    Public Property FromDate As Object
+    Public Property ToDate As Object
 End Class
 #End Region
 

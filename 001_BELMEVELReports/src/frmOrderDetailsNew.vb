@@ -448,4 +448,18 @@ Public Class ParamOrderDetails
 #End Region
 
     ' End of class definition 
+    Public Property DateFrom As Date
+    Public Property DateTo As Date
+    Public Property IsSolved As Boolean
+    Public Property Source As Object
+    Public Property bDetailed As Boolean
+    Public Property bOrderWiseBatchLocation As Boolean
+    Public Property bUnMatchedGoodsDel As Boolean
+    Public Property bUnMatchedGoodsRcd As Boolean
+    Public Property bclearedPO As Boolean
+    Public Property bclearedSO As Boolean
+    Public Property boutstandingPO As Boolean
+    Public Property boutstandingSO As Boolean
+    Public Property strLedgerName As Object
+    Public Property strStockItemName As Object
 End Class

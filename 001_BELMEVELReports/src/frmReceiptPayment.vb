@@ -167,5 +167,6 @@ End Class
 
     End Sub
 
+    Public Property WindowID As Object
 End Class
 #End Region
