@@ -1,0 +1,28 @@
+using System;
+using System.Globalization;
+
+namespace GridExtensions
+{
+    /// <summary>
+    /// Cell values of one type by (row, col), as BaseGrid.Alpha / Float / Integer / Date read and
+    /// write them: reading converts the cell's value (an empty cell gives the type's default),
+    /// writing stores the value in the cell.
+    /// </summary>
+    public class GridTypedCells<T>
+    {
+        private readonly BaseGrid grid;
+        internal GridTypedCells(BaseGrid grid) { this.grid = grid; }
+
+        public T this[int rowIndex, int colIndex]
+        {
+            get
+            {
+                object v = grid[rowIndex, colIndex].CellValue;
+                if (v == null || v is DBNull || (v is string && ((string)v).Length == 0)) return default(T);
+                if (v is T) return (T)v;
+                return (T)Convert.ChangeType(v, typeof(T), CultureInfo.CurrentCulture);
+            }
+            set { grid[rowIndex, colIndex].CellValue = value; }
+        }
+    }
+}
