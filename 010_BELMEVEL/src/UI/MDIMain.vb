@@ -312,6 +312,7 @@ Partial Public Class MDIMain
             MdiClient1.Location = New Point(0, 0)
             MdiClient1.BringToFront()
             MdiClient1.Left = 190
+            Me.Controls.OfType(Of MdiClient)().First().BringToFront()
 
             CheckWarnInfo()
             CheckConnection()
@@ -388,6 +389,19 @@ Partial Public Class MDIMain
     End Function
 
     Private Sub ProcessNavigateCommand(ByVal accl As Accelerators)
+        Dim gallery As Form = Nothing
+        Select Case accl
+            Case Accelerators.MastersGallery
+                gallery = BELMEVEL.UI.MasterForm.DefInstance
+            Case Accelerators.VouchersGallery
+                gallery = BELMEVEL.UI.TransactionForm.DefInstance
+            Case Accelerators.ReportsGallery
+                gallery = ReportForm.DefInstance
+        End Select
+        If gallery Is Nothing Then Exit Sub
+        gallery.MdiParent = Me
+        gallery.Show()
+        gallery.Activate()
     End Sub
 
     Private Sub MDIMain_MdiChildActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.MdiChildActivate
@@ -706,6 +720,7 @@ eh:
 
 
     Private Sub bbiShowHideToolbar_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiShowHideToolbar.ItemClick
+        MoneyToolbar.Visible = Not MoneyToolbar.Visible
     End Sub
 
     Private Sub beiSearch_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)

@@ -108,7 +108,7 @@ Partial Friend Class frmPage3 : Inherits BaseSAPage : Implements IWizardPage
                 Case Ecol.StartDate
                     fiscal.StartDate = CStr(dr(0)("StartDate"))
                 Case Ecol.EndDate
-                    fiscal.EndDate = CInt(dr(0)("EndDate"))
+                    fiscal.EndDate = CStr(dr(0)("EndDate"))
                 ' Any other column, including Extra, returns True without saving. grd_ValidateCell
                 ' passes that back as Cancel.
                 Case Else
@@ -171,6 +171,20 @@ Partial Friend Class frmPage3 : Inherits BaseSAPage : Implements IWizardPage
         End If
         ' This runs on every check change, so dtFinancial always follows the end date.
         dtFinancial.EditValue = dtFinancialEndDate.EditValue
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the books' beginning (also the start of the financial year and the last voucher
+    ''' entry date of a company with no vouchers yet), the financial year's end and whether
+    ''' several periods are used.
+    ''' </summary>
+    Public Overrides Sub SaveData()
+        If FeatureSet Is Nothing Then FeatureSet = New FeaturesType
+        FeatureSet.BooksBeginningFrom = dtBooks.DateTime
+        FeatureSet.LastVoucherEntryDate = dtBooks.DateTime
+        FeatureSet.FinancialYearFrom = dtBooks.DateTime
+        FeatureSet.FinancialYearTo = dtFinancialEndDate.DateTime
+        FeatureSet.UseFiscalYear = chkMultiPeriod.Checked
     End Sub
 
 End Class
