@@ -17,6 +17,65 @@ namespace DevExpress.XtraTreeList
 
         public TreeList() { OptionsView = new TreeListOptionsView(this); }
 
+        public Columns.TreeListColumnCollection Columns { get; } = new Columns.TreeListColumnCollection();
+        public TreeListOptionsMenu OptionsMenu { get; } = new TreeListOptionsMenu();
+        public TreeListOptionsCustomization OptionsCustomization { get; } = new TreeListOptionsCustomization();
+        public TreeListSortInfo SortInfo { get; } = new TreeListSortInfo();
+        public string PaintStyleName { get; set; }
+        public LineStyle TreeLineStyle { get; set; }
+
+        /// <summary>Adds a column showing the data field fieldName under caption (the field name when empty).</summary>
+        public Columns.TreeListColumn AddColumn(string fieldName, string caption)
+        {
+            Columns.TreeListColumn column = Columns.Add();
+            column.FieldName = fieldName;
+            column.Caption = string.IsNullOrEmpty(caption) ? fieldName : caption;
+            column.VisibleIndex = Columns.Count - 1;
+            return column;
+        }
+
+        /// <summary>Adds a node with one value per column under parentNode (at the top when Nothing);
+        /// the first value is its text.</summary>
+        public Nodes.TreeListNode AppendNode(object nodeData, Nodes.TreeListNode parentNode)
+        {
+            object[] values = nodeData as object[] ?? new object[] { nodeData };
+            var node = new Nodes.TreeListNode(values.Length > 0 ? System.Convert.ToString(values[0]) : "", null);
+            node.Values = values;
+            if (parentNode != null) parentNode.Nodes.Add(node); else Nodes.Add(node);
+            return node;
+        }
+
+        /// <summary>Writes the nodes, one line each (values tab-separated, indented by level), to fileName.</summary>
+        public void ExportToText(string fileName)
+        {
+            var sb = new System.Text.StringBuilder();
+            WriteNodes(Nodes, 0, sb);
+            System.IO.File.WriteAllText(fileName, sb.ToString());
+        }
+        public void ExportToHtml(string fileName) { ExportToText(fileName); }
+        public void ExportToMht(string fileName) { ExportToText(fileName); }
+        public void ExportToPdf(string fileName) { ExportToText(fileName); }
+        public void ExportToRtf(string fileName) { ExportToText(fileName); }
+        public void ExportToXls(string fileName) { ExportToText(fileName); }
+        public void ExportToExcel(string fileName) { ExportToText(fileName); }
+
+        private static void WriteNodes(TreeNodeCollection nodes, int level, System.Text.StringBuilder sb)
+        {
+            foreach (TreeNode n in nodes)
+            {
+                var ln = n as Nodes.TreeListNode;
+                object[] values = ln != null && ln.Values != null ? ln.Values : new object[] { n.Text };
+                sb.Append(new string('\t', level));
+                sb.AppendLine(string.Join("\t", System.Array.ConvertAll(values, v => System.Convert.ToString(v))));
+                WriteNodes(n.Nodes, level + 1, sb);
+            }
+        }
+
+        public void ClearNodes() { Nodes.Clear(); }
+        public void ClearColumns() { Columns.Clear(); }
+        public void BeginUnboundLoad() { BeginUpdate(); }
+        public void EndUnboundLoad() { EndUpdate(); }
+
         public object DataSource { get; set; }
         public string DataMember { get; set; }
         /// <summary>The column whose value is each node's text (the first other column if unset).</summary>

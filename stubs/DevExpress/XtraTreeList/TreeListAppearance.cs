@@ -6,5 +6,6 @@ namespace DevExpress.XtraTreeList
     public class TreeListAppearance
     {
         public Color SelectedForeColor { get; set; }
+        public DevExpress.Utils.AppearanceObject Empty { get; } = new DevExpress.Utils.AppearanceObject();
     }
 }

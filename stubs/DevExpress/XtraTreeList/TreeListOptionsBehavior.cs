@@ -4,6 +4,10 @@ namespace DevExpress.XtraTreeList
     public class TreeListOptionsBehavior
     {
         public bool Editable { get; set; } = true;
+        public bool AutoSort { get; set; } = true;
+        public bool AutoSelectAllInEditor { get; set; } = true;
+        public bool AutoFilterRowInplaceEditor { get; set; }
+        public bool AllowQuickHideColumns { get; set; } = true;
         public bool PopulateServiceColumns { get; set; }
         public bool ResizeNodes { get; set; } = true;
     }

@@ -4,5 +4,7 @@ namespace DevExpress.XtraTreeList
     public class TreeListOptionsPrint
     {
         public bool PrintTreeButtons { get; set; } = true;
+        public bool AllowSelectedRows { get; set; }
+        public bool AllowMultiColumn { get; set; }
     }
 }

@@ -8,6 +8,9 @@ namespace DevExpress.XtraTreeList
         private bool showCheckBoxes;
         internal TreeListOptionsView(TreeList owner) { this.owner = owner; }
 
+        public bool ShowColumns { get; set; } = true;
+        public bool ShowIndicator { get; set; } = true;
+
         public bool ShowCheckBoxes
         {
             get { return showCheckBoxes; }

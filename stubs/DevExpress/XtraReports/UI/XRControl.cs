@@ -30,6 +30,7 @@ namespace DevExpress.XtraReports.UI
         public List<XRControl> Controls { get; } = new List<XRControl>();
         public double Weight { get; set; } = 1;
         public StylePriority StylePriority { get; } = new StylePriority();
+        public StyleUsing StyleUsing { get; } = new StyleUsing();
         public TextAlignment TextAlignment { get; set; }
         public Size Size { get { return Size.Round(SizeF); } set { SizeF = value; } }
         public Point Location { get { return Point.Round(new PointF(LocationFloat.X, LocationFloat.Y)); } set { LocationFloat = new PointFloat(value.X, value.Y); } }

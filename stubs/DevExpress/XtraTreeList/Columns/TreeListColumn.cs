@@ -6,5 +6,13 @@ namespace DevExpress.XtraTreeList.Columns
     {
         public string FieldName { get; set; }
         public string Caption { get; set; }
+        public DevExpress.Utils.FormatInfo Format { get; } = new DevExpress.Utils.FormatInfo();
+        public TreeListOptionsColumn OptionsColumn { get; } = new TreeListOptionsColumn();
+        public int Width { get; set; } = 75;
+        public int VisibleIndex { get; set; }
+        public bool Visible { get; set; } = true;
+        public bool AllowEdit { get; set; } = true;
+        public DevExpress.Data.SummaryItemType SummaryFooter { get; set; }
+        public string SummaryFooterStrFormat { get; set; }
     }
 }

@@ -19,5 +19,13 @@ namespace DevExpress.XtraTreeList.Nodes
 
         public int StateImageIndex { get; set; } = -1;
         public bool HasChildren { get { return Nodes.Count > 0; } }
+
+        /// <summary>The node's cell values, one per column (set by TreeList.AppendNode).</summary>
+        internal object[] Values { get; set; }
+        /// <summary>The node's value in column columnIndex (Nothing past its values).</summary>
+        public object GetValue(int columnIndex)
+        {
+            return Values != null && columnIndex >= 0 && columnIndex < Values.Length ? Values[columnIndex] : null;
+        }
     }
 }

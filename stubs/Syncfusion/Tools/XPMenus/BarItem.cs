@@ -9,6 +9,9 @@ namespace Syncfusion.Windows.Forms.Tools.XPMenus
     {
         public string Text { get; set; } = "";
         public bool BeginGroup { get; set; }
+        public string BarName { get; set; }
+        public int ImageIndex { get; set; } = -1;
+        public int ImageListIndex { get { return ImageIndex; } set { ImageIndex = value; } }
         public bool Enabled { get; set; } = true;
 
         public event EventHandler Click;
