@@ -17,7 +17,120 @@ Public Class BaseDlgReportCustomize
     Protected bShowAppearanceOfName As Boolean
     Protected prop As Object
 
+#Region "Layout"
+    ''' <summary>The dialog's tabs (title, font, chart) and the grid tab the dialogs add their own pages to.</summary>
+    Protected Friend WithEvents BaseTabControl As New Syncfusion.Windows.Forms.Tools.TabControlAdv
+    Protected Friend WithEvents TabPageTitle As New Syncfusion.Windows.Forms.Tools.TabPageAdv("Title")
+    Protected Friend WithEvents TabPageFont As New Syncfusion.Windows.Forms.Tools.TabPageAdv("Font")
+    Protected Friend WithEvents TabPageChart As New Syncfusion.Windows.Forms.Tools.TabPageAdv("Chart")
+    Protected Friend WithEvents GridTab As New Syncfusion.Windows.Forms.Tools.TabPageAdv("Options")
+    Protected Friend WithEvents txtTitle As New TextBox
+    Protected Friend WithEvents BtnFont As New Button
+    ''' <summary>The middle area and the options area the dialogs lay their controls on.</summary>
+    Protected Friend WithEvents pbxMiddle As New Panel
+    Protected Friend pbxOptions As Panel
+    Protected Friend WithEvents lblHeader As New Label
+    Protected Friend baseExpandPanel As New ExpandPanelSettings
+    Protected Friend Helper As New HelpProvider
+    ''' <summary>The button strip: OK, Cancel, Apply and Help.</summary>
+    Protected Friend WithEvents PnlButtons As New Panel
+    Protected Friend WithEvents btnOK As New Button
+    Protected Friend WithEvents btnCancel As New Button
+    Protected Friend WithEvents cmdApply As New Button
+    Protected Friend WithEvents btnHelp As New Button
+    ''' <summary>A dialog's own OK / Cancel buttons, when its designer has them.</summary>
+    Protected Friend cmdOK As Button
+    Protected Friend cmdCancel As Button
+    Protected Friend BaseButtonsRightMargin As Integer = 10
+    Protected Friend Frame As Boolean
+    ''' <summary>The options object saved with a customized report, and the dialog that customized it.</summary>
+    Protected Friend ObjReportObjectToSerialize As Object
+    Protected Friend ObjCustomized As Object
+    Protected Friend OBJ_ID As Object
+    Protected Friend SCREEN_NAME As Object
+    ''' <summary>The product name shown in the dialog's header.</summary>
+    Protected Friend sAppName As String = Application.ProductName
+    ''' <summary>The caption of the dialog's tab (the report's name).</summary>
+    Public Property TabText As String
+
+    Private Sub LayoutBase()
+        PnlButtons.Dock = DockStyle.Bottom
+        PnlButtons.Height = 36
+        btnOK.Text = "OK"
+        btnCancel.Text = "Cancel"
+        cmdApply.Text = "Apply"
+        btnHelp.Text = "Help"
+        Dim x As Integer = 8
+        For Each b As Button In New Button() {btnOK, btnCancel, cmdApply, btnHelp}
+            b.Location = New Point(x, 6)
+            b.Size = New Size(75, 24)
+            x += 81
+            PnlButtons.Controls.Add(b)
+        Next
+        btnOK.DialogResult = DialogResult.OK
+        btnCancel.DialogResult = DialogResult.Cancel
+        AcceptButton = btnOK
+        CancelButton = btnCancel
+        txtTitle.Location = New Point(8, 8)
+        txtTitle.Width = 300
+        TabPageTitle.Controls.Add(txtTitle)
+        BtnFont.Text = "Font..."
+        BtnFont.Location = New Point(8, 8)
+        TabPageFont.Controls.Add(BtnFont)
+        BaseTabControl.Dock = DockStyle.Fill
+        BaseTabControl.TabPages.Add(GridTab)
+        BaseTabControl.TabPages.Add(TabPageTitle)
+        If bFontTab Then BaseTabControl.TabPages.Add(TabPageFont)
+        If bChartTab Then BaseTabControl.TabPages.Add(TabPageChart)
+        lblHeader.Dock = DockStyle.Top
+        Controls.Add(BaseTabControl)
+        Controls.Add(lblHeader)
+        Controls.Add(PnlButtons)
+    End Sub
+
+    Private Sub BaseDlgReportCustomize_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        If prop IsNot Nothing Then SetControls(prop)
+    End Sub
+
+    ''' <summary>OK writes the choices into the options before the dialog closes.</summary>
+    Private Sub btnOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnOK.Click
+        UpdateReportParameters()
+        If prop IsNot Nothing Then GetControlValues(prop)
+    End Sub
+
+    ''' <summary>Apply writes the choices into the options and leaves the dialog open.</summary>
+    Private Sub cmdApply_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdApply.Click
+        UpdateReportParameters()
+        If prop IsNot Nothing Then GetControlValues(prop)
+    End Sub
+
+    ''' <summary>Puts the options the base tabs show (the title) into their controls.</summary>
+    Protected Sub SetControls(ByVal options As Object)
+        SetControlValues(options)
+    End Sub
+
+    Protected Sub SetControlValues(ByVal options As Object)
+        Dim o As ReportOptionsBase = TryCast(options, ReportOptionsBase)
+        If o IsNot Nothing Then txtTitle.Text = o.Title
+    End Sub
+
+    ''' <summary>Reads the base tabs' controls back into the options.</summary>
+    Protected Sub GetControlValues(ByVal options As Object)
+        Dim o As ReportOptionsBase = TryCast(options, ReportOptionsBase)
+        If o IsNot Nothing Then o.Title = txtTitle.Text
+    End Sub
+
+    ''' <summary>Shows or hides the page layout (title and font) tabs.</summary>
+    Protected Sub ShowPageLayout(ByVal bShow As Boolean)
+        For Each page As TabPage In New TabPage() {TabPageTitle, TabPageFont}
+            If bShow AndAlso Not BaseTabControl.TabPages.Contains(page) Then BaseTabControl.TabPages.Add(page)
+            If Not bShow Then BaseTabControl.TabPages.Remove(page)
+        Next
+    End Sub
+#End Region
+
     Public Sub New()
+        LayoutBase()
     End Sub
 
     Public Sub New(ByVal bFontTab As Boolean, ByVal bChartTab As Boolean, ByVal bDateTab As Boolean, ByVal eTab As eTabIndex, ByVal iUserTabIndex As Integer, Optional ByVal selectControl As Object = Nothing, Optional ByVal bShowAppearanceOfName As Boolean = False)
@@ -28,6 +141,7 @@ Public Class BaseDlgReportCustomize
         Me.iUserTabIndex = iUserTabIndex
         Me.selectControl = selectControl
         Me.bShowAppearanceOfName = bShowAppearanceOfName
+        LayoutBase()
     End Sub
 
     Public Sub New(ByVal strWindowID As String, ByVal bFontTab As Boolean, ByVal bChartTab As Boolean, ByVal bDateTab As Boolean, ByVal eTab As eTabIndex, ByVal iUserTabIndex As Integer, Optional ByVal selectControl As Object = Nothing, Optional ByVal bShowAppearanceOfName As Boolean = False)
