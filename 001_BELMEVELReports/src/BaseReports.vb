@@ -43,6 +43,99 @@ Public Class BaseReports
     Public Sub New()
     End Sub
 
+    ''' <summary>Whether the user changed the report's layout since it was opened, and what changed.</summary>
+    Protected _isReportCustomized As Boolean
+    Protected ReportChangeItems As New ArrayList
+
+    ''' <summary>Forgets the layout changes made to the report.</summary>
+    Protected Sub ResetReportChangeItems()
+        _isReportCustomized = False
+        ReportChangeItems.Clear()
+    End Sub
+
+    ''' <summary>The report window stops being the active one.</summary>
+    Protected Sub Leave_MDIChild()
+        IsActive = False
+    End Sub
+
+    Protected Sub CallOnLeave(ByVal sender As Object, ByVal e As EventArgs)
+        Leave_MDIChild()
+    End Sub
+
+    ''' <summary>Whether the user may change the data the report shows (no per-user rights are kept here).</summary>
+    Protected Function GrantWrite() As Boolean
+        Return True
+    End Function
+
+    ''' <summary>Takes the report's options from a saved settings file (none: the defaults).</summary>
+    Protected Sub SetupReportParam(ByVal fileName As String, ByVal windowID As String)
+        SetParam(fileName)
+    End Sub
+
+    ''' <summary>Opens the customize dialog on its display tab.</summary>
+    Protected Sub Customize()
+        ShowCustomize(eTabIndex.DISPLAY)
+    End Sub
+
+    ''' <summary>Opens the detail under the current cell; a report that has one overrides this.</summary>
+    Protected Overridable Sub DrillDown()
+        If ActiveGrid IsNot Nothing Then DrillDown(ActiveGrid.CurrentCell.RowIndex, ActiveGrid.CurrentCell.ColIndex)
+    End Sub
+
+    Protected Overridable Sub DrillDown(ByVal rowIndex As Integer, ByVal colIndex As Integer)
+    End Sub
+
+    ''' <summary>The report's period as printed above it.</summary>
+    Protected Function GetDateRangeString(ByVal grid As Object, ByVal rs As Object) As String
+        Return GetDateRange()
+    End Function
+
+    ''' <summary>Keeps the totals grid scrolled with the main grid.</summary>
+    Protected Sub grd_LeftColChanged(ByVal sender As Object, ByVal e As GridRowColIndexChangedEventArgs)
+        If gcBase IsNot Nothing AndAlso gcGT IsNot Nothing Then gcGT.LeftColIndex = gcBase.LeftColIndex
+    End Sub
+
+    ''' <summary>Shows the print preview of the report's active grid.</summary>
+    Protected Sub Preview()
+        If ActiveGrid Is Nothing Then Return
+        Using dlg As New PrintPreviewDialog
+            dlg.Document = New GridPrintDocument(ActiveGrid, True)
+            dlg.ShowDialog(Me)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Opens the report's options dialog (found by name: DlgCR + the report's name without "frm")
+    ''' on the given tab with the report's options, and rebuilds the report when it closes with OK.
+    ''' </summary>
+    Protected Sub ShowCustomize_Base(ByVal eTab As eTabIndex, ByVal iUserTabIndex As Integer, ByVal displayOptions As Object, Optional ByRef selectControl As Object = Nothing)
+        Dim dlgType As Type = Me.GetType().Assembly.GetType(Me.GetType().Namespace & ".DlgCR" & Me.GetType().Name.Substring(3), False, True)
+        If dlgType Is Nothing Then Return
+        Dim dlgObject As Object = Nothing
+        For Each ctor As Reflection.ConstructorInfo In dlgType.GetConstructors()
+            Dim ps As Reflection.ParameterInfo() = ctor.GetParameters()
+            If ps.Length > 0 AndAlso displayOptions IsNot Nothing AndAlso ps(0).ParameterType.IsInstanceOfType(displayOptions) Then
+                Dim args(ps.Length - 1) As Object
+                args(0) = displayOptions
+                For i As Integer = 1 To ps.Length - 1
+                    args(i) = If(ps(i).IsOptional, ps(i).DefaultValue, Nothing)
+                Next
+                dlgObject = ctor.Invoke(args)
+                Exit For
+            End If
+        Next
+        If dlgObject Is Nothing Then dlgObject = Activator.CreateInstance(dlgType)
+        Using dlg As Form = CType(dlgObject, Form)
+            Dim customize As IReportCustomizeDialog = TryCast(dlg, IReportCustomizeDialog)
+            If customize IsNot Nothing Then customize.UpdateControls(displayOptions)
+            If dlg.ShowDialog(Me) = DialogResult.OK Then
+                If customize IsNot Nothing Then customize.UpdateReportParameters()
+                UpdateReport()
+            End If
+        End Using
+    End Sub
+
+
     ''' <summary>Shows the wait cursor while the report is being built, the default one after.</summary>
     Public Sub ShowWaitCursor(ByVal bShow As Boolean)
         Me.Cursor = If(bShow, Cursors.WaitCursor, Cursors.Default)
