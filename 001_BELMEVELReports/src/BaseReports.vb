@@ -43,6 +43,45 @@ Public Class BaseReports
     Public Sub New()
     End Sub
 
+    ''' <summary>Guards the two grids' LeftColChanged handlers against setting each other in turn.</summary>
+    Protected m_gridscrollled As Boolean
+    Private mGridInfo As ReportGridInfo
+
+    ''' <summary>The grid the report works in, with its cell notes (Nothing when the report has no grid).</summary>
+    Protected Function GetActiveGridControl(ByVal frm As Form) As ReportGridInfo
+        If ActiveGrid Is Nothing Then Return Nothing
+        If mGridInfo Is Nothing OrElse mGridInfo.Item IsNot ActiveGrid Then mGridInfo = New ReportGridInfo(ActiveGrid)
+        Return mGridInfo
+    End Function
+
+    ''' <summary>Whether the cell at (row, col) of the working grid holds a name (text that is not a number).</summary>
+    Protected Function CellContainsName(ByVal rowIndex As Integer, ByVal colIndex As Integer) As Boolean
+        If ActiveGrid Is Nothing Then Return False
+        Dim text As String = ActiveGrid(rowIndex, colIndex).Text
+        Return text <> "" AndAlso Not IsNumeric(text)
+    End Function
+
+    ''' <summary>Makes grid the grid the report works in.</summary>
+    Protected Sub ExGridInitialize(ByVal grid As GridControl)
+        ActiveGrid = grid
+    End Sub
+
+    ''' <summary>Gives the cell a right-aligned amount format and returns it (for setting its value).</summary>
+    Protected Shared Function PutCurrencyFormat(ByVal style As GridStyleInfo) As GridStyleInfo
+        style.CellValueType = GetType(Decimal)
+        style.Format = "#,##0.00"
+        style.HorizontalAlignment = GridHorizontalAlignment.Right
+        Return style
+    End Function
+
+    ''' <summary>Lines the totals grid's columns up with the main grid's.</summary>
+    Protected Sub FormatGrid()
+        If gcBase Is Nothing OrElse gcGT Is Nothing Then Return
+        For c As Integer = 0 To Math.Min(gcBase.ColCount, gcGT.ColCount)
+            gcGT.Model.ColWidths(c) = gcBase.Model.ColWidths(c)
+        Next
+    End Sub
+
     ''' <summary>Whether the user changed the report's layout since it was opened, and what changed.</summary>
     Protected _isReportCustomized As Boolean
     Protected ReportChangeItems As New ArrayList
