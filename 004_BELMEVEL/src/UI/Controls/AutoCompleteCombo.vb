@@ -93,7 +93,7 @@ Public Class AutoCompleteCombo
     Public Property WatermarkText As String
     Public Property WatermarkEnabled As Boolean
     Public Property MaxDownItem As Integer
-    Public ReadOnly Property DropDownItems As New List(Of String)
+    Public ReadOnly Property DropDownItems As New List(Of Object)
     Public ReadOnly Property DefaultItem As New DefaultItemInfo
     Public Property UseTabForSelectionGrid As Boolean
     Public Property UpperCase As Boolean
