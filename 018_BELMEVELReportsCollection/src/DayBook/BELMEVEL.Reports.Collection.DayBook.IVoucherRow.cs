@@ -49,5 +49,17 @@ namespace BELMEVEL.Reports.Collection.DayBook
         decimal CommissionRate { get; set; }
         decimal CommissionAmount { get; set; }
         string CurrencySymbol { get; set; }
+        /// <summary>The voucher amount and the ledger it is posted to (the names the reconciliation reports use).</summary>
+        decimal Amount { get; set; }
+        string LedgerName { get; set; }
+        /// <summary>"Dr" or "Cr": which side the line is on.</summary>
+        string DRCR { get; set; }
+        /// <summary>The parts of the voucher's form number: text and number pairs.</summary>
+        string StringVch1 { get; set; }
+        string StringVch2 { get; set; }
+        string StringVch3 { get; set; }
+        string NumericVch1 { get; set; }
+        string NumericVch2 { get; set; }
+        string NumericVch3 { get; set; }
 	}
 }

@@ -242,6 +242,24 @@ namespace BELMEVEL.Reports.Collection.DayBook
         private string mChNo;
 		#endregion
 
+        public decimal Amount { get { return VoucherAmount; } set { VoucherAmount = value; } }
+        public string LedgerName { get { return Particulars; } set { Particulars = value; } }
+        public string DRCR { get; set; }
+        public string ChequeNo { get { return ChNo; } set { ChNo = value; } }
+        public string StringVch1 { get; set; }
+        public string StringVch2 { get; set; }
+        public string StringVch3 { get; set; }
+        public string NumericVch1 { get; set; }
+        public string NumericVch2 { get; set; }
+        public string NumericVch3 { get; set; }
+        /// <summary>The names the bank reconciliation reads: ledger, voucher type, id, date, debit and credit.</summary>
+        public string Ledgername { get { return Particulars; } set { Particulars = value; } }
+        public string Vchtype { get { return VoucherType; } set { VoucherType = value; } }
+        public int ID { get { return VoucherID; } set { VoucherID = value; } }
+        public DateTime Date_Renamed { get { return VoucherDate; } set { VoucherDate = value; } }
+        public decimal Debit { get { return AmountDr; } set { AmountDr = value; } }
+        public decimal Credit { get { return AmountCr; } set { AmountCr = value; } }
+
         /// <summary>
         /// Returns a fixed tag rather than the row's data, so printing a collection of these rows
         /// shows only repeated tags.
