@@ -22,7 +22,7 @@ Public Class ParamCCMonthly
     Public Property IsStockItemWise As Boolean Implements IParamCCMonthly.IsStockItemWise
     Public Property StockItemID As Integer Implements IParamCCMonthly.StockItemID
     Public Property CostCentre As String
-    Public Property Periodicity As String
+    Public Property Periodicity As Periodicity
     Public Property ShowClosingBalance As Boolean
     Public Property ShowNettTransaction As Boolean
     Public Property ShowPercentage As Boolean

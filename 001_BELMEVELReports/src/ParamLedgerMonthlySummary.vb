@@ -232,7 +232,7 @@ Public Class ParamLedgerMonthlySummary
 #End Region
 
     Public Property LedgerName As String
-    Public Property Periodicity As String
+    Public Property Periodicity As Periodicity
     Public Property chkAverage As Boolean
     Public Property chkCloseBal As Boolean
     Public Property chkHighLow As Boolean

@@ -12,6 +12,6 @@ Public Class ParamMonthlyCashFlow
     Public Property GroupMonthlyCashFlow As Boolean Implements IParamMonthlyCashFlow.GroupMonthlyCashFlow
     Public Property AutoColGroup As Integer Implements IParamMonthlyCashFlow.AutoColGroup
     Public Property GroupID As Integer Implements IParamMonthlyCashFlow.GroupID
-    Public Property Periodicity As String
+    Public Property Periodicity As Periodicity
     Public Property chkAverage As Boolean
 End Class

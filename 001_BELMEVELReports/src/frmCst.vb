@@ -12,7 +12,7 @@ Imports GridExtensions
 Imports Syncfusion.Drawing
 Imports Syncfusion.Windows.Forms.Grid
 Imports Syncfusion.Windows.Forms
-Imports BELMEVEL.BaseForm.eTabIndex
+Imports BELMEVEL.eTabIndex
 Imports TPPIAPI.Factories.Implementation
 
 

@@ -135,7 +135,7 @@ Imports BELMEVEL.Reports.Pref
     Private Sub DrillDown(ByVal rowIndex As Integer, ByVal colIndex As Integer)
         Dim rownumber As String
         Dim index As Integer
-        Dim TabIndex As BaseForm.eTabIndex
+        Dim TabIndex As eTabIndex
 
         rownumber = ""
         For index = rowIndex To 0 Step -1
@@ -148,19 +148,19 @@ Imports BELMEVEL.Reports.Pref
         ' Labels must match exactly, including the trailing colon. Any other text opens the ledger
         ' tab.
         If rownumber = "Int.:" Then
-            TabIndex = BaseForm.eTabIndex.TABINTEREST
+            TabIndex = eTabIndex.TABINTEREST
         ElseIf rownumber = "Fine:" Then
-            TabIndex = BaseForm.eTabIndex.TABFINE
+            TabIndex = eTabIndex.TABFINE
         ElseIf rownumber = "Taxable:" Then
-            TabIndex = BaseForm.eTabIndex.TABTAXABLE
+            TabIndex = eTabIndex.TABTAXABLE
         ElseIf rownumber = "Rebate:" Then
-            TabIndex = BaseForm.eTabIndex.TABREBATE
+            TabIndex = eTabIndex.TABREBATE
         ElseIf rownumber = "MisAdd:" Then
-            TabIndex = BaseForm.eTabIndex.TABMISCADDITION
+            TabIndex = eTabIndex.TABMISCADDITION
         ElseIf rownumber = "MisLes:" Then
-            TabIndex = BaseForm.eTabIndex.TABMISCLESS
+            TabIndex = eTabIndex.TABMISCLESS
         Else
-            TabIndex = BaseForm.eTabIndex.TABLEDGER
+            TabIndex = eTabIndex.TABLEDGER
         End If
 
         Dim MainRow As Collection.MonthlyVoucherRegister.MainRow
