@@ -88,6 +88,6 @@ Public Class ParamMfgProcessOrderDetails
     End Property
     Public Property DispCurrencyFormatter As Object
     Public Property DispNumericFormatter As Object
-    Public Property ReportType As Object
+    Public Property ReportType As eModule.eMfgOrderDetails
     Public Property TotalQuantityProduced As String
 End Class

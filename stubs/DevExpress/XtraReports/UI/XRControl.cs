@@ -19,7 +19,7 @@ namespace DevExpress.XtraReports.UI
         public float BorderWidth { get; set; }
         public BorderSide Borders { get; set; }
         public PaddingInfo Padding { get; set; }
-        public PointFloat LocationFloat { get; set; }
+        public DevExpress.Utils.PointFloat LocationFloat { get; set; }
         public SizeF SizeF { get; set; }
         public float HeightF { get { return SizeF.Height; } set { SizeF = new SizeF(SizeF.Width, value); } }
         public float WidthF { get { return SizeF.Width; } set { SizeF = new SizeF(value, SizeF.Height); } }
@@ -33,7 +33,7 @@ namespace DevExpress.XtraReports.UI
         public StyleUsing StyleUsing { get; } = new StyleUsing();
         public TextAlignment TextAlignment { get; set; }
         public Size Size { get { return Size.Round(SizeF); } set { SizeF = value; } }
-        public Point Location { get { return Point.Round(new PointF(LocationFloat.X, LocationFloat.Y)); } set { LocationFloat = new PointFloat(value.X, value.Y); } }
+        public Point Location { get { return Point.Round(new PointF(LocationFloat.X, LocationFloat.Y)); } set { LocationFloat = new DevExpress.Utils.PointFloat(value.X, value.Y); } }
         public bool Multiline { get; set; }
         public bool WordWrap { get; set; } = true;
         public bool CanGrow { get; set; } = true;
