@@ -18,6 +18,12 @@ Public Class AutoCompleteCombo
     ''' <summary>
     ''' Handlers are attached here, so every instance gets them, including designer-created ones.
     ''' </summary>
+    ''' <summary>Made by a designer: the box is added to the form's components.</summary>
+    Public Sub New(ByVal container As System.ComponentModel.IContainer)
+        Me.New()
+        If container IsNot Nothing Then container.Add(Me)
+    End Sub
+
     Public Sub New()
         MyBase.New()
         AddHandler Me.DropDown, AddressOf AutoCompleteCombo_DropDown
