@@ -43,6 +43,9 @@ namespace BELMEVEL.Reports.Collection.BalanceSheet
             get { return mPercentage; }
             set { mPercentage = value; }
         }
+        /// <summary>The group's figure (the same value as Amount).</summary>
+        public decimal Value { get { return Amount; } set { Amount = value; } }
+
         public decimal Amount
         {
             get { return mAmount; }

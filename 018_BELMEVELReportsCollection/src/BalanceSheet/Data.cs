@@ -55,6 +55,21 @@ namespace BELMEVEL.Reports.Collection.BalanceSheet
         /// Builds a dump of four parts in a fixed order: working capital, left, right, net flow.
         /// Gross and Nett are not included.
         /// </summary>
+        private RowCollection mRows = new RowCollection();
+        private ColGroupCollection mColGroups = new ColGroupCollection();
+        /// <summary>The report's rows (a tree) and its column groups (one per period or company).</summary>
+        public RowCollection Rows { get { return mRows; } set { mRows = value; } }
+        public ColGroupCollection ColGroups { get { return mColGroups; } set { mColGroups = value; } }
+        /// <summary>Whether the rows are sorted by caption when merged.</summary>
+        public bool AutoSort { get; set; }
+        /// <summary>The IDs of the column groups, in order.</summary>
+        public string[] GetColumnIDs()
+        {
+            string[] ids = new string[mColGroups.Count];
+            for (int i = 0; i < ids.Length; i++) ids[i] = ((ColGroup)mColGroups[i]).ID;
+            return ids;
+        }
+
         public override string ToString()
         {
             if (this.IsDirty())

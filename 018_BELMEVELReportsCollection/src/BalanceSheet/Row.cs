@@ -43,6 +43,26 @@ namespace BELMEVEL.Reports.Collection.BalanceSheet
             get { return this.mRows; }
             set { this.mRows = value; }
         }
+        /// <summary>The row's caption (the same text as Name).</summary>
+        public string strDescription { get { return Name; } set { Name = value; } }
+        /// <summary>The column group (1-based) the row's figure is totalled in.</summary>
+        public int positionGroup { get; set; }
+        /// <summary>Whether the row is shown in the left-hand (liabilities) column.</summary>
+        public bool bShowInLeftColumn { get; set; } = true;
+        /// <summary>Whether the row opens into its child rows.</summary>
+        public bool Expandable { get; set; }
+        /// <summary>Named values the report attaches to the row (e.g. "Sign", "Name").</summary>
+        public System.Collections.Hashtable Attributes { get; } = new System.Collections.Hashtable();
+        /// <summary>The number of child rows.</summary>
+        public int Count { get { return mRows == null ? 0 : mRows.Count; } }
+        /// <summary>The row's figures of column group index, made on first use.</summary>
+        public ColGroup ColByGroup(int index)
+        {
+            if (mCols == null) mCols = new ColGroupCollection();
+            while (mCols.Count <= index) mCols.Add(new ColGroup());
+            return (ColGroup)mCols[index];
+        }
+
         public ColGroupCollection Cols
         {
             get { return this.mCols; }
