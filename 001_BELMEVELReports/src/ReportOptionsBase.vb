@@ -138,4 +138,44 @@ Public Class ReportOptionsBase
 		Return Clone()
 	End Function
 
+	''' <summary>The columns of a multi-column report (one per period or company), and the report's place in a merge.</summary>
+	Public ReadOnly Property Columns As New List(Of ReportColumn)
+	Public Property SerialNumber As Integer
+	Private Shared mLastSerialNumber As Integer
+
+	''' <summary>Gives these options the next serial number, so merged columns keep their order.</summary>
+	Public Sub GenerateSerialNumber()
+		SerialNumber = System.Threading.Interlocked.Increment(mLastSerialNumber)
+	End Sub
+
+	''' <summary>Adds a column for startDate..endDate of the company companyKey.</summary>
+	Public Sub AddColumn(ByVal startDate As Date, ByVal endDate As Date, ByVal companyKey As Integer)
+		Columns.Add(New ReportColumn("C" & (Columns.Count + 1).ToString(), startDate, endDate, companyKey))
+	End Sub
+
+	''' <summary>Removes the column with the ID columnID; returns these options.</summary>
+	Public Function RemoveColumn(ByVal columnID As String) As Object
+		Columns.RemoveAll(Function(c) c.ID = columnID)
+		Return Me
+	End Function
+
+	''' <summary>
+	''' The options of each column: a copy of these options per column, dated and keyed by it
+	''' (one copy of these options when there are no columns). The array is of this options type.
+	''' </summary>
+	Public Function UpdateList(ByVal options As Object) As Object
+		Dim n As Integer = Math.Max(1, Columns.Count)
+		Dim list As Array = Array.CreateInstance(Me.GetType(), n)
+		For i As Integer = 0 To n - 1
+			Dim copy As ReportOptionsBase = CType(Clone(), ReportOptionsBase)
+			If Columns.Count > 0 Then
+				copy.StartDate = Columns(i).StartDate
+				copy.EndDate = Columns(i).EndDate
+				copy.CompanyKey = Columns(i).CompanyKey
+			End If
+			list.SetValue(copy, i)
+		Next
+		Return list
+	End Function
+
 End Class

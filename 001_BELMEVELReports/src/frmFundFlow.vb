@@ -132,6 +132,12 @@ Public Class ParamFundFlow
 
 #End Region
 
+    ''' <summary>The fund flow figures for these options (built by FundFlowData).</summary>
+    Public Function GetData() As Collection.BalanceSheet.Data
+        Dim builder As New FundFlowData
+        builder.DisplayOptions = Me
+        Return CType(builder.GetData(), Collection.BalanceSheet.Data)
+    End Function
 End Class
 #End Region
 
