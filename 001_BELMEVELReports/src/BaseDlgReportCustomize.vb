@@ -120,6 +120,13 @@ Public Class BaseDlgReportCustomize
         If o IsNot Nothing Then o.Title = txtTitle.Text
     End Sub
 
+    ''' <summary>The control inside container named after the saved setting cpt (Nothing when there is none).</summary>
+    Protected Function GetControl(ByVal container As Control, ByVal options As Object, ByVal cpt As CustomizeProperty) As Control
+        Dim found As Control() = container.Controls.Find(cpt.Name, True)
+        If found.Length = 0 Then Return Nothing
+        Return found(0)
+    End Function
+
     ''' <summary>Shows or hides the page layout (title and font) tabs.</summary>
     Protected Sub ShowPageLayout(ByVal bShow As Boolean)
         For Each page As TabPage In New TabPage() {TabPageTitle, TabPageFont}

@@ -178,4 +178,11 @@ Public Class ReportOptionsBase
 		Return list
 	End Function
 
+	''' <summary>The settings an options dialog saves by control name (see CustomizeProperty); For Each walks them.</summary>
+	Public ReadOnly Property CustomProperties As New List(Of CustomizeProperty)
+
+	Public Function GetEnumerator() As IEnumerator
+		Return CustomProperties.GetEnumerator()
+	End Function
+
 End Class
