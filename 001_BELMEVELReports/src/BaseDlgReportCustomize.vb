@@ -127,6 +127,12 @@ Public Class BaseDlgReportCustomize
         Return found(0)
     End Function
 
+    ''' <summary>Opens the dialog on the tab asked for: the user's tab index when given, else the eTab tab.</summary>
+    Protected Sub Init(ByVal dlg As Form, ByVal eTab As eTabIndex, ByVal iUserTabIndex As Integer)
+        Dim index As Integer = If(iUserTabIndex <> 0, iUserTabIndex, CInt(eTab))
+        If index >= 0 AndAlso index < BaseTabControl.TabPages.Count Then BaseTabControl.SelectedIndex = index
+    End Sub
+
     ''' <summary>Shows or hides the page layout (title and font) tabs.</summary>
     Protected Sub ShowPageLayout(ByVal bShow As Boolean)
         For Each page As TabPage In New TabPage() {TabPageTitle, TabPageFont}

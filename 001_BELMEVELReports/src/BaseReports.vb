@@ -143,6 +143,11 @@ Public Class BaseReports
         End Using
     End Sub
 
+    ''' <summary>Opens the report's options dialog for frm on the given tab with the report's options.</summary>
+    Protected Sub ShowTabbedCustomize(ByVal frm As Form, ByVal eTab As eTabIndex, ByVal iUserTabIndex As Integer)
+        ShowCustomize_Base(eTab, iUserTabIndex, Options)
+    End Sub
+
     ''' <summary>
     ''' Opens the report's options dialog (found by name: DlgCR + the report's name without "frm")
     ''' on the given tab with the report's options, and rebuilds the report when it closes with OK.

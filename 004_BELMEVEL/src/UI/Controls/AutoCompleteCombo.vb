@@ -145,6 +145,7 @@ Public Class AutoCompleteCombo
     Public Property Transaction As Object
     Public Property ShowItemToolTips As Boolean
     Public Property RowMember As String
+    Public Property DataMember As String
     ''' <summary>The saved query (selection) of the box, kept with a report's options.</summary>
     Public Property SystemQueryInfo As String
 
