@@ -1,0 +1,16 @@
+''' <summary>
+''' The column headings the bank reconciliation and bills receivable/payable reports share.
+''' </summary>
+Public Module ReportCaptions
+    Public Const mlstrDate As String = "Date"
+    Public Const mlstrLedgerDetails As String = "Particulars"
+    Public Const mlstrVchType As String = "Vch Type"
+    Public Const mlstrVchNumber As String = "Vch No."
+    Public Const mlstrChequeNo As String = "Cheque No."
+    Public Const mlstrBankDate As String = "Bank Date"
+    Public Const mlstrDebitAmount As String = "Debit"
+    Public Const mlstrCreditAmount As String = "Credit"
+    Public Const mlstrRefNo As String = "Ref. No."
+    Public Const mlstrTotalDays As String = "Days"
+    Public Const mlstrNature As String = "Nature"
+End Module
