@@ -43,6 +43,16 @@ Public Class BaseReports
     Public Sub New()
     End Sub
 
+    ''' <summary>True while the window sets itself up, so handlers can tell the grid is still being built.</summary>
+    Protected FormLoading As Boolean
+    ''' <summary>Whether the report is shown again after it is printed.</summary>
+    Public ShowReportOnPrint As Boolean
+
+    ''' <summary>Sets the window's height, given in twips (15 to a pixel).</summary>
+    Protected Sub SetHeight(ByVal twips As Integer)
+        Height = twips \ 15
+    End Sub
+
     ''' <summary>Guards the two grids' LeftColChanged handlers against setting each other in turn.</summary>
     Protected m_gridscrollled As Boolean
     Private mGridInfo As ReportGridInfo
