@@ -8,8 +8,14 @@ namespace BELMEVEL.Reports.Collection.AgeingAnalysis
     /// the constructor sets nothing.
     /// </summary>
     [Serializable]
-    public class Data : IData
+    public class Data : System.Collections.Generic.Dictionary<string, Row>, IData
     {
+        /// <summary>The rows grouped by ageing period (the key is the period in days), and the
+        /// side ("Dr"/"Cr") the amounts are shown on.</summary>
+        public string ConraFor { get; set; }
+
+        protected Data(System.Runtime.Serialization.SerializationInfo info, System.Runtime.Serialization.StreamingContext context) : base(info, context) { }
+
         #region Fields
         #region Object Instances
         IRowCollection mRows;

@@ -79,6 +79,15 @@ namespace BELMEVEL.Reports.Collection.AgeingAnalysis
         #endregion
 
         #region Default Constructor
+        /// <summary>The ageing period (in days) the row stands for, its amount, the items in it,
+        /// the side ("Dr"/"Cr") and the currency factor the amounts were divided by.</summary>
+        public int Period { get; set; }
+        public decimal PeriodAmount { get; set; }
+        private readonly System.Collections.Generic.List<Item> mItems = new System.Collections.Generic.List<Item>();
+        public System.Collections.Generic.List<Item> Items() { return mItems; }
+        public string ConraFor { get; set; }
+        public decimal CurrConversion { get; set; }
+
         public Row() {}
         #endregion
 
