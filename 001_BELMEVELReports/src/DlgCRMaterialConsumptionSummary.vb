@@ -39,7 +39,7 @@ Public Class DlgCRMaterialConsumptionSummary
 
   Public Sub UpdateControls(ByVal prop As Object) Implements BELMEVEL.IReportCustomizeDialog.UpdateControls
     ' Replaces the options object only. Controls are read from it on Load.
-    Me.DisplayOptions = CType(prop, BELMEVEL.ParamMaterialConsumptionSummary)
+    Me.DisplayOptions = CType(prop, ParamMaterialConsumptionSummary)
   End Sub
   Public Sub UpdateReportParameters() Implements BELMEVEL.IReportCustomizeDialog.UpdateReportParameters
     ' A blank job is stored as it is; nothing here rejects it.

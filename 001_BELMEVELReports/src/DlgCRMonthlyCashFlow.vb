@@ -41,7 +41,7 @@ Public Class DlgCRMonthlyCashFlow
   End Function
 
   Public Sub UpdateControls(ByVal prop As Object) Implements BELMEVEL.IReportCustomizeDialog.UpdateControls
-    Me.DisplayOptions = CType(prop, BELMEVEL.ParamMonthlyCashFlow)
+    Me.DisplayOptions = CType(prop, ParamMonthlyCashFlow)
   End Sub
   Public Sub UpdateReportParameters() Implements BELMEVEL.IReportCustomizeDialog.UpdateReportParameters
 
