@@ -420,7 +420,7 @@ Partial Class DlgCRStockAgeing
         Me.grd.TabIndex = 1126
         Me.grd.UseSortArrows2000 = True
         Me.grd.UseSortArrowsXP = True
-        Me.grd.VisualStyle = GridExtensions.GridVisualStyles.Office2003
+        Me.grd.VisualStyle = Syncfusion.Windows.Forms.GridVisualStyles.Office2003
         '
         'DlgCRStockAgeing
         '
