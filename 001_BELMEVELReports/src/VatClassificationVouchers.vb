@@ -168,7 +168,7 @@ Imports Syncfusion.Windows.Forms.Grid
     End Sub
     Public Sub ResizeToFit() Implements BELMEVEL.IReportForm.ResizeToFit
     End Sub
-    Public Sub UpdateReport() Implements BELMEVEL.ICustomizable.UpdateReport
+    Public Sub UpdateReport() Implements BELMEVEL.IReportForm.UpdateReport
     End Sub
     Public Function GetReportTitle() As String Implements BELMEVEL.IReportForm.GetReportTitle
     End Function
@@ -261,4 +261,7 @@ End Class
     End Sub
 
 
+    Public Property CustomPeriodID As Object
+    Public Property ToDate As Object
+    Public Property fromDate As Object
 End Class

@@ -86,7 +86,7 @@ Public Class frmVoucherExtract
 	End Sub
 
 #Region " UpdatePeriodMenu implementation "
-	Public Sub RefreshReport(ByVal sender As Object) Implements IRefreshable.RefreshReport
+	Public Sub RefreshReport(ByVal sender As Object) Implements IReportForm.RefreshReport
 	End Sub
 #End Region
 
@@ -105,13 +105,13 @@ Public Class frmVoucherExtract
 	Public Function GetWindowID() As String Implements IWindowID.GetWindowID
 	End Function
 
-	Public Sub _Preview() Implements IReportForm._Preview
+	Public Sub _Preview()
 	End Sub
 
 #End Region
 
 
-	Public Sub _ShowExportDialog() Implements IReportForm._ShowExportDialog
+	Public Sub _ShowExportDialog()
 	End Sub
 
 	''' <summary>
@@ -124,7 +124,7 @@ Public Class frmVoucherExtract
 	Public Sub SetParam(ByVal Options As Object) Implements IReportForm.SetParam
 	End Sub
 
-	Public Sub ResizeToFit() Implements IResizableComponent.ResizeToFit
+	Public Sub ResizeToFit() Implements IReportForm.ResizeToFit
 	End Sub
 
 	Public Sub UpdateReport() Implements IReportForm.UpdateReport

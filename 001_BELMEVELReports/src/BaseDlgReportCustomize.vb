@@ -1,0 +1,197 @@
+''' <summary>
+''' Base of the report options dialogs: a tabbed dialog (title, font and chart tabs, a date tab)
+''' with OK / Cancel / Apply buttons. The report's options object comes in through the
+''' constructor or UpdateControls; the dialog writes the user's choices back on OK.
+''' </summary>
+Public Class BaseDlgReportCustomize
+    Inherits Form
+    Implements IReportCustomizeDialog
+
+    Protected bFontTab As Boolean
+    Protected bChartTab As Boolean
+    Protected bDateTab As Boolean
+    Protected eTab As eTabIndex
+    Protected iUserTabIndex As Integer
+    Protected selectControl As Object
+    Protected strWindowID As String
+    Protected bShowAppearanceOfName As Boolean
+    Protected prop As Object
+
+#Region "Layout"
+    ''' <summary>The dialog's tabs (title, font, chart) and the grid tab the dialogs add their own pages to.</summary>
+    Protected Friend WithEvents BaseTabControl As New Syncfusion.Windows.Forms.Tools.TabControlAdv
+    Protected Friend WithEvents TabPageTitle As New Syncfusion.Windows.Forms.Tools.TabPageAdv("Title")
+    Protected Friend WithEvents TabPageFont As New Syncfusion.Windows.Forms.Tools.TabPageAdv("Font")
+    Protected Friend WithEvents TabPageChart As New Syncfusion.Windows.Forms.Tools.TabPageAdv("Chart")
+    Protected Friend WithEvents GridTab As New Syncfusion.Windows.Forms.Tools.TabPageAdv("Options")
+    Protected Friend WithEvents txtTitle As New TextBox
+    Protected Friend WithEvents BtnFont As New Button
+    ''' <summary>The middle area and the options area the dialogs lay their controls on.</summary>
+    Protected Friend WithEvents pbxMiddle As New Panel
+    Protected Friend pbxOptions As Panel
+    Protected Friend WithEvents lblHeader As New Label
+    Protected Friend baseExpandPanel As New ExpandPanelSettings
+    Protected Friend Helper As New HelpProvider
+    ''' <summary>The button strip: OK, Cancel, Apply and Help.</summary>
+    Protected Friend WithEvents PnlButtons As New Panel
+    Protected Friend WithEvents btnOK As New Button
+    Protected Friend WithEvents btnCancel As New Button
+    Protected Friend WithEvents cmdApply As New Button
+    Protected Friend WithEvents btnHelp As New Button
+    ''' <summary>A dialog's own OK / Cancel buttons, when its designer has them.</summary>
+    Protected Friend cmdOK As Button
+    Protected Friend cmdCancel As Button
+    Protected Friend BaseButtonsRightMargin As Integer = 10
+    Protected Friend Frame As Boolean
+    ''' <summary>The options object saved with a customized report, and the dialog that customized it.</summary>
+    Protected Friend ObjReportObjectToSerialize As Object
+    Protected Friend ObjCustomized As Object
+    Protected Friend OBJ_ID As Object
+    Protected Friend SCREEN_NAME As Object
+    ''' <summary>The product name shown in the dialog's header.</summary>
+    Protected Friend sAppName As String = Application.ProductName
+    ''' <summary>The caption of the dialog's tab (the report's name).</summary>
+    Public Property TabText As String
+
+    Private Sub LayoutBase()
+        PnlButtons.Dock = DockStyle.Bottom
+        PnlButtons.Height = 36
+        btnOK.Text = "OK"
+        btnCancel.Text = "Cancel"
+        cmdApply.Text = "Apply"
+        btnHelp.Text = "Help"
+        Dim x As Integer = 8
+        For Each b As Button In New Button() {btnOK, btnCancel, cmdApply, btnHelp}
+            b.Location = New Point(x, 6)
+            b.Size = New Size(75, 24)
+            x += 81
+            PnlButtons.Controls.Add(b)
+        Next
+        btnOK.DialogResult = DialogResult.OK
+        btnCancel.DialogResult = DialogResult.Cancel
+        AcceptButton = btnOK
+        CancelButton = btnCancel
+        txtTitle.Location = New Point(8, 8)
+        txtTitle.Width = 300
+        TabPageTitle.Controls.Add(txtTitle)
+        BtnFont.Text = "Font..."
+        BtnFont.Location = New Point(8, 8)
+        TabPageFont.Controls.Add(BtnFont)
+        BaseTabControl.Dock = DockStyle.Fill
+        BaseTabControl.TabPages.Add(GridTab)
+        BaseTabControl.TabPages.Add(TabPageTitle)
+        If bFontTab Then BaseTabControl.TabPages.Add(TabPageFont)
+        If bChartTab Then BaseTabControl.TabPages.Add(TabPageChart)
+        lblHeader.Dock = DockStyle.Top
+        Controls.Add(BaseTabControl)
+        Controls.Add(lblHeader)
+        Controls.Add(PnlButtons)
+    End Sub
+
+    Private Sub BaseDlgReportCustomize_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        If prop IsNot Nothing Then SetControls(prop)
+    End Sub
+
+    ''' <summary>OK writes the choices into the options before the dialog closes.</summary>
+    Private Sub btnOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnOK.Click
+        UpdateReportParameters()
+        If prop IsNot Nothing Then GetControlValues(prop)
+    End Sub
+
+    ''' <summary>Apply writes the choices into the options and leaves the dialog open.</summary>
+    Private Sub cmdApply_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdApply.Click
+        UpdateReportParameters()
+        If prop IsNot Nothing Then GetControlValues(prop)
+    End Sub
+
+    ''' <summary>Puts the options the base tabs show (the title) into their controls.</summary>
+    Protected Sub SetControls(ByVal options As Object)
+        SetControlValues(options)
+    End Sub
+
+    Protected Sub SetControlValues(ByVal options As Object)
+        Dim o As ReportOptionsBase = TryCast(options, ReportOptionsBase)
+        If o IsNot Nothing Then txtTitle.Text = o.Title
+    End Sub
+
+    ''' <summary>Reads the base tabs' controls back into the options.</summary>
+    Protected Sub GetControlValues(ByVal options As Object)
+        Dim o As ReportOptionsBase = TryCast(options, ReportOptionsBase)
+        If o IsNot Nothing Then o.Title = txtTitle.Text
+    End Sub
+
+    ''' <summary>The control inside container named after the saved setting cpt (Nothing when there is none).</summary>
+    Protected Function GetControl(ByVal container As Control, ByVal options As Object, ByVal cpt As CustomizeProperty) As Control
+        Dim found As Control() = container.Controls.Find(cpt.Name, True)
+        If found.Length = 0 Then Return Nothing
+        Return found(0)
+    End Function
+
+    ''' <summary>Opens the dialog on the tab asked for: the user's tab index when given, else the eTab tab.</summary>
+    Protected Sub Init(ByVal dlg As Form, ByVal eTab As eTabIndex, ByVal iUserTabIndex As Integer)
+        Dim index As Integer = If(iUserTabIndex <> 0, iUserTabIndex, CInt(eTab))
+        If index >= 0 AndAlso index < BaseTabControl.TabPages.Count Then BaseTabControl.SelectedIndex = index
+    End Sub
+
+    ''' <summary>Shows or hides the page layout (title and font) tabs.</summary>
+    Protected Sub ShowPageLayout(ByVal bShow As Boolean)
+        For Each page As TabPage In New TabPage() {TabPageTitle, TabPageFont}
+            If bShow AndAlso Not BaseTabControl.TabPages.Contains(page) Then BaseTabControl.TabPages.Add(page)
+            If Not bShow Then BaseTabControl.TabPages.Remove(page)
+        Next
+    End Sub
+#End Region
+
+    Public Sub New()
+        LayoutBase()
+    End Sub
+
+    Public Sub New(ByVal bFontTab As Boolean, ByVal bChartTab As Boolean, ByVal bDateTab As Boolean, ByVal eTab As eTabIndex, ByVal iUserTabIndex As Integer, Optional ByVal selectControl As Object = Nothing, Optional ByVal bShowAppearanceOfName As Boolean = False)
+        Me.bFontTab = bFontTab
+        Me.bChartTab = bChartTab
+        Me.bDateTab = bDateTab
+        Me.eTab = eTab
+        Me.iUserTabIndex = iUserTabIndex
+        Me.selectControl = selectControl
+        Me.bShowAppearanceOfName = bShowAppearanceOfName
+        LayoutBase()
+    End Sub
+
+    Public Sub New(ByVal strWindowID As String, ByVal bFontTab As Boolean, ByVal bChartTab As Boolean, ByVal bDateTab As Boolean, ByVal eTab As eTabIndex, ByVal iUserTabIndex As Integer, Optional ByVal selectControl As Object = Nothing, Optional ByVal bShowAppearanceOfName As Boolean = False)
+        Me.New(bFontTab, bChartTab, bDateTab, eTab, iUserTabIndex, selectControl, bShowAppearanceOfName)
+        Me.strWindowID = strWindowID
+    End Sub
+
+    Public Sub New(ByVal prop As Object, ByVal bFontTab As Boolean, ByVal bChartTab As Boolean, ByVal bDateTab As Boolean, ByVal eTab As eTabIndex, ByVal iUserTabIndex As Integer, Optional ByVal selectControl As Object = Nothing, Optional ByVal bShowAppearanceOfName As Boolean = False)
+        Me.New(bFontTab, bChartTab, bDateTab, eTab, iUserTabIndex, selectControl, bShowAppearanceOfName)
+        Me.prop = prop
+    End Sub
+
+    Public Sub New(ByVal prop As Object, ByVal strWindowID As String, ByVal bFontTab As Boolean, ByVal bChartTab As Boolean, ByVal bDateTab As Boolean, ByVal eTab As eTabIndex, ByVal iUserTabIndex As Integer, Optional ByVal selectControl As Object = Nothing, Optional ByVal bShowAppearanceOfName As Boolean = False)
+        Me.New(bFontTab, bChartTab, bDateTab, eTab, iUserTabIndex, selectControl, bShowAppearanceOfName)
+        Me.prop = prop
+        Me.strWindowID = strWindowID
+    End Sub
+
+    Public Overridable Sub Reset()
+    End Sub
+
+#Region "IReportCustomizeDialog"
+    ''' <summary>Writes the dialog's choices into the options object; each dialog does its own.</summary>
+    Public Overridable Sub UpdateReportParameters() Implements IReportCustomizeDialog.UpdateReportParameters
+    End Sub
+
+    ''' <summary>Takes the options object the dialog edits.</summary>
+    Public Overridable Sub UpdateControls(ByVal prop As Object) Implements IReportCustomizeDialog.UpdateControls
+        Me.prop = prop
+    End Sub
+
+    Public Overridable Function GetObjectToSerialize() As Object Implements IReportCustomizeDialog.GetObjectToSerialize
+        Return prop
+    End Function
+
+    Public Overridable Function GetReportWindowID() As String Implements IReportCustomizeDialog.GetReportWindowID
+        Return strWindowID
+    End Function
+#End Region
+End Class

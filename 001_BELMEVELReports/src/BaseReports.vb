@@ -1,0 +1,283 @@
+Imports Syncfusion.Windows.Forms.Grid
+
+''' <summary>
+''' Base of the report windows: holds the report's options and title, implements the report
+''' window contract (IReportForm) with defaults a report overrides, and gives the helpers the
+''' reports share (wait cursor, customize dialog, grid lists for printing and export).
+''' </summary>
+Public Class BaseReports
+    Inherits Form
+    Implements IReportForm
+
+    ''' <summary>The report's options (its ParamX object).</summary>
+    Public Property Options() As Object
+    ''' <summary>The title shown on the window and printed above the report.</summary>
+    Public Property ReportTitle() As String
+    ''' <summary>The key the window is registered under in the main window.</summary>
+    Public Property WindowKey() As String
+    Public Property IsActive() As Boolean
+    Public Property AllowDragDrop() As Boolean
+    ''' <summary>Whether the customize dialog applies its changes to the report as they are made.</summary>
+    Public Property ShowReportOnDialogChange() As Boolean
+    ''' <summary>The grid the user works in; the first grid of the report when none was set.</summary>
+    Public Property ActiveGrid() As GridControl
+        Get
+            If mActiveGrid Is Nothing Then
+                Dim grids As GridControl() = GetGrids()
+                If grids IsNot Nothing AndAlso grids.Length > 0 Then Return grids(0)
+            End If
+            Return mActiveGrid
+        End Get
+        Set(ByVal value As GridControl)
+            mActiveGrid = value
+        End Set
+    End Property
+    Private mActiveGrid As GridControl
+
+    ''' <summary>The report's main grid and its grand-total grid, when the designer names them.</summary>
+    Protected WithEvents gcBase As GridExtensions.BaseGrid
+    Protected WithEvents gcGT As GridExtensions.BaseGrid
+    ''' <summary>Builds the report's data off the screen thread.</summary>
+    Protected WithEvents BackgroundReportWorker As New System.ComponentModel.BackgroundWorker
+
+    Public Sub New()
+    End Sub
+
+    ''' <summary>True while the window sets itself up, so handlers can tell the grid is still being built.</summary>
+    Protected FormLoading As Boolean
+    ''' <summary>Whether the report is shown again after it is printed.</summary>
+    Public ShowReportOnPrint As Boolean
+
+    ''' <summary>Sets the window's height, given in twips (15 to a pixel).</summary>
+    Protected Sub SetHeight(ByVal twips As Integer)
+        Height = twips \ 15
+    End Sub
+
+    ''' <summary>Guards the two grids' LeftColChanged handlers against setting each other in turn.</summary>
+    Protected m_gridscrollled As Boolean
+    Private mGridInfo As ReportGridInfo
+
+    ''' <summary>The grid the report works in, with its cell notes (Nothing when the report has no grid).</summary>
+    Protected Function GetActiveGridControl(ByVal frm As Form) As ReportGridInfo
+        If ActiveGrid Is Nothing Then Return Nothing
+        If mGridInfo Is Nothing OrElse mGridInfo.Item IsNot ActiveGrid Then mGridInfo = New ReportGridInfo(ActiveGrid)
+        Return mGridInfo
+    End Function
+
+    ''' <summary>Whether the cell at (row, col) of the working grid holds a name (text that is not a number).</summary>
+    Protected Function CellContainsName(ByVal rowIndex As Integer, ByVal colIndex As Integer) As Boolean
+        If ActiveGrid Is Nothing Then Return False
+        Dim text As String = ActiveGrid(rowIndex, colIndex).Text
+        Return text <> "" AndAlso Not IsNumeric(text)
+    End Function
+
+    ''' <summary>Makes grid the grid the report works in.</summary>
+    Protected Sub ExGridInitialize(ByVal grid As GridControl)
+        ActiveGrid = grid
+    End Sub
+
+    ''' <summary>Gives the cell a right-aligned amount format and returns it (for setting its value).</summary>
+    Protected Shared Function PutCurrencyFormat(ByVal style As GridStyleInfo) As GridStyleInfo
+        style.CellValueType = GetType(Decimal)
+        style.Format = "#,##0.00"
+        style.HorizontalAlignment = GridHorizontalAlignment.Right
+        Return style
+    End Function
+
+    ''' <summary>Lines the totals grid's columns up with the main grid's.</summary>
+    Protected Sub FormatGrid()
+        If gcBase Is Nothing OrElse gcGT Is Nothing Then Return
+        For c As Integer = 0 To Math.Min(gcBase.ColCount, gcGT.ColCount)
+            gcGT.Model.ColWidths(c) = gcBase.Model.ColWidths(c)
+        Next
+    End Sub
+
+    ''' <summary>Whether the user changed the report's layout since it was opened, and what changed.</summary>
+    Protected _isReportCustomized As Boolean
+    Protected ReportChangeItems As New ArrayList
+
+    ''' <summary>Forgets the layout changes made to the report.</summary>
+    Protected Sub ResetReportChangeItems()
+        _isReportCustomized = False
+        ReportChangeItems.Clear()
+    End Sub
+
+    ''' <summary>The report window stops being the active one.</summary>
+    Protected Sub Leave_MDIChild()
+        IsActive = False
+    End Sub
+
+    Protected Sub CallOnLeave(ByVal sender As Object, ByVal e As EventArgs)
+        Leave_MDIChild()
+    End Sub
+
+    ''' <summary>Whether the user may change the data the report shows (no per-user rights are kept here).</summary>
+    Protected Function GrantWrite() As Boolean
+        Return True
+    End Function
+
+    ''' <summary>Takes the report's options from a saved settings file (none: the defaults).</summary>
+    Protected Sub SetupReportParam(ByVal fileName As String, ByVal windowID As String)
+        SetParam(fileName)
+    End Sub
+
+    ''' <summary>Opens the customize dialog on its display tab.</summary>
+    Protected Sub Customize()
+        ShowCustomize(eTabIndex.DISPLAY)
+    End Sub
+
+    ''' <summary>Opens the detail under the current cell; a report that has one overrides this.</summary>
+    Protected Overridable Sub DrillDown()
+        If ActiveGrid IsNot Nothing Then DrillDown(ActiveGrid.CurrentCell.RowIndex, ActiveGrid.CurrentCell.ColIndex)
+    End Sub
+
+    Protected Overridable Sub DrillDown(ByVal rowIndex As Integer, ByVal colIndex As Integer)
+    End Sub
+
+    ''' <summary>The report's period as printed above it.</summary>
+    Protected Function GetDateRangeString(ByVal grid As Object, ByVal rs As Object) As String
+        Return GetDateRange()
+    End Function
+
+    ''' <summary>Keeps the totals grid scrolled with the main grid.</summary>
+    Protected Sub grd_LeftColChanged(ByVal sender As Object, ByVal e As GridRowColIndexChangedEventArgs)
+        If gcBase IsNot Nothing AndAlso gcGT IsNot Nothing Then gcGT.LeftColIndex = gcBase.LeftColIndex
+    End Sub
+
+    ''' <summary>Shows the print preview of the report's active grid.</summary>
+    Protected Sub Preview()
+        If ActiveGrid Is Nothing Then Return
+        Using dlg As New PrintPreviewDialog
+            dlg.Document = New GridPrintDocument(ActiveGrid, True)
+            dlg.ShowDialog(Me)
+        End Using
+    End Sub
+
+    ''' <summary>Opens the report's options dialog for frm on the given tab with the report's options.</summary>
+    Protected Sub ShowTabbedCustomize(ByVal frm As Form, ByVal eTab As eTabIndex, ByVal iUserTabIndex As Integer)
+        ShowCustomize_Base(eTab, iUserTabIndex, Options)
+    End Sub
+
+    ''' <summary>
+    ''' Opens the report's options dialog (found by name: DlgCR + the report's name without "frm")
+    ''' on the given tab with the report's options, and rebuilds the report when it closes with OK.
+    ''' </summary>
+    Protected Sub ShowCustomize_Base(ByVal eTab As eTabIndex, ByVal iUserTabIndex As Integer, ByVal displayOptions As Object, Optional ByRef selectControl As Object = Nothing)
+        Dim dlgType As Type = Me.GetType().Assembly.GetType(Me.GetType().Namespace & ".DlgCR" & Me.GetType().Name.Substring(3), False, True)
+        If dlgType Is Nothing Then Return
+        Dim dlgObject As Object = Nothing
+        For Each ctor As Reflection.ConstructorInfo In dlgType.GetConstructors()
+            Dim ps As Reflection.ParameterInfo() = ctor.GetParameters()
+            If ps.Length > 0 AndAlso displayOptions IsNot Nothing AndAlso ps(0).ParameterType.IsInstanceOfType(displayOptions) Then
+                Dim args(ps.Length - 1) As Object
+                args(0) = displayOptions
+                For i As Integer = 1 To ps.Length - 1
+                    args(i) = If(ps(i).IsOptional, ps(i).DefaultValue, Nothing)
+                Next
+                dlgObject = ctor.Invoke(args)
+                Exit For
+            End If
+        Next
+        If dlgObject Is Nothing Then dlgObject = Activator.CreateInstance(dlgType)
+        Using dlg As Form = CType(dlgObject, Form)
+            Dim customize As IReportCustomizeDialog = TryCast(dlg, IReportCustomizeDialog)
+            If customize IsNot Nothing Then customize.UpdateControls(displayOptions)
+            If dlg.ShowDialog(Me) = DialogResult.OK Then
+                If customize IsNot Nothing Then customize.UpdateReportParameters()
+                UpdateReport()
+            End If
+        End Using
+    End Sub
+
+
+    ''' <summary>Shows the wait cursor while the report is being built, the default one after.</summary>
+    Public Sub ShowWaitCursor(ByVal bShow As Boolean)
+        Me.Cursor = If(bShow, Cursors.WaitCursor, Cursors.Default)
+    End Sub
+
+    ''' <summary>The report's settings as XML, saved with a customized report.</summary>
+    Protected Overridable Function GetXML() As String
+        Return ""
+    End Function
+
+    Public Overridable Sub Reset()
+    End Sub
+
+    Protected Overridable Sub CreateLetter()
+    End Sub
+
+    Protected Overridable Sub ResizeGridForPrinting(ByVal sender As Object, ByVal e As ResizeGridEventArgs)
+    End Sub
+
+    ''' <summary>The report's grids, in the order they are printed, one after the other.</summary>
+    Protected Function GetMultiGridControl() As GridControl()
+        Dim grids As New List(Of GridControl)
+        CollectGrids(Me, grids)
+        Return grids.ToArray()
+    End Function
+
+    Private Shared Sub CollectGrids(ByVal parent As Control, ByVal grids As List(Of GridControl))
+        For Each c As Control In parent.Controls
+            If TypeOf c Is GridControl Then
+                grids.Add(DirectCast(c, GridControl))
+            Else
+                CollectGrids(c, grids)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Whether each grid of GetMultiGridControl is merged with the one before it when printed.</summary>
+    Protected Function GetMergeOrder() As Boolean()
+        Dim grids As GridControl() = GetMultiGridControl()
+        Dim order(grids.Length - 1) As Boolean
+        For i As Integer = 1 To order.Length - 1
+            order(i) = True
+        Next
+        Return order
+    End Function
+
+    ''' <summary>A file name in the user's documents folder for an export of this report.</summary>
+    Protected Function GetGeneratedFormFileName(ByVal fileName As String) As String
+        Return IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), fileName)
+    End Function
+
+#Region "IReportForm"
+    Public Overridable Sub RefreshReport(ByVal sender As Object) Implements IReportForm.RefreshReport
+        UpdateReport()
+    End Sub
+
+    Public Overridable Function GetReportTitle() As String Implements IReportForm.GetReportTitle
+        Return ReportTitle
+    End Function
+
+    Public Overridable Function GetDateRange() As String Implements IReportForm.GetDateRange
+        Dim o As ReportOptionsBase = TryCast(Options, ReportOptionsBase)
+        If o Is Nothing Then Return ""
+        Return o.StartDate.ToString("dd-MMM-yyyy") & " to " & o.EndDate.ToString("dd-MMM-yyyy")
+    End Function
+
+    Public Overridable Function GetGridMergeOrder() As Boolean() Implements IReportForm.GetGridMergeOrder
+        Return GetMergeOrder()
+    End Function
+
+    Public Overridable Function GetGrids() As GridControl() Implements IReportForm.GetGrids
+        Return GetMultiGridControl()
+    End Function
+
+    Public Overridable Sub ShowCustomize(ByVal eTab As eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements IReportForm.ShowCustomize
+    End Sub
+
+    Public Overridable Sub ResizeToFit() Implements IReportForm.ResizeToFit
+    End Sub
+
+    Public Overridable Sub SetParam(ByVal Options As Object) Implements IReportForm.SetParam
+        Me.Options = Options
+    End Sub
+
+    Public Overridable Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
+    End Sub
+
+    Public Overridable Sub UpdateReport() Implements IReportForm.UpdateReport
+    End Sub
+#End Region
+End Class
