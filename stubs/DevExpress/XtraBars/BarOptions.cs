@@ -14,6 +14,5 @@ namespace DevExpress.XtraBars
         public bool RotateWhenVertical { get; set; } = true;
         public bool UseWholeRow { get; set; }
         public bool DisableClose { get; set; }
-        public bool DisableCustomization { get; set; }
     }
 }

@@ -14,7 +14,6 @@ namespace Syncfusion.Windows.Forms.Tools.XPMenus
         public int ImageListIndex { get { return ImageIndex; } set { ImageIndex = value; } }
         public bool Enabled { get; set; } = true;
         public string ToolTipText { get; set; }
-        public int ImageIndex { get; set; } = -1;
 
         public event EventHandler Click;
 
