@@ -3,19 +3,22 @@
 # there is no display) and ends with the runner's summary: "N passed, N failed".
 set -euo pipefail
 cd "$(dirname "$0")"
-dotnet build Enterprise.sln -c Release -nologo -v q -clp:ErrorsOnly -m
+[ "${1:-}" = --tests-only ] || dotnet build Enterprise.sln -c Release -nologo -v q -clp:ErrorsOnly -m
 tests=$(ls tests/*/bin/Release/*.Tests.dll 2>/dev/null || true)
 if [ -z "$tests" ]; then echo "0 passed, 0 failed"; exit 1; fi
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 export MONO_IOMAP=all
-run() { if [ -n "${DISPLAY:-}" ]; then "$@"; else xvfb-run -a -s "-screen 0 1280x1024x24" "$@"; fi; }
+# Without a display, the test runs go inside one Xvfb server.
+if [ -z "${DISPLAY:-}" ]; then
+  exec xvfb-run -a -s "-screen 0 1280x1024x24" bash "$0" --tests-only
+fi
 status=0
 rm -rf TestResults && mkdir -p TestResults
 # One runner process per test assembly (a screen's timers or threads stay inside its own
 # process), each with a time limit.
 for t in $tests; do
   name=$(basename "$t" .dll)
-  run timeout 600 mono "$runner" "$t" -xml "TestResults/$name.xml" -noshadow -parallel none || status=$?
+  timeout 600 mono "$runner" "$t" -xml "TestResults/$name.xml" -noshadow -parallel none || status=$?
 done
 python3 - <<'PY'
 import glob, xml.etree.ElementTree as E
