@@ -3,14 +3,20 @@
 # there is no display) and ends with the runner's summary: "N passed, N failed".
 set -euo pipefail
 cd "$(dirname "$0")"
-[ "${1:-}" = --tests-only ] || dotnet build Enterprise.sln -c Release -nologo -v q -clp:ErrorsOnly -m
+dotnet build Enterprise.sln -c Release -nologo -v q -clp:ErrorsOnly -m
 tests=$(ls tests/*/bin/Release/*.Tests.dll 2>/dev/null || true)
 if [ -z "$tests" ]; then echo "0 passed, 0 failed"; exit 1; fi
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 export MONO_IOMAP=all
-# Without a display, the test runs go inside one Xvfb server.
+# Without a display, the test runs go inside one Xvfb server of their own.
 if [ -z "${DISPLAY:-}" ]; then
-  exec xvfb-run -a -s "-screen 0 1280x1024x24" bash "$0" --tests-only
+  for n in $(seq 90 250); do
+    [ -e "/tmp/.X$n-lock" ] && continue
+    Xvfb ":$n" -screen 0 1280x1024x24 -nolisten tcp >/dev/null 2>&1 &
+    xvfb=$!; sleep 1
+    if kill -0 "$xvfb" 2>/dev/null; then export DISPLAY=":$n"; break; fi
+  done
+  trap 'kill "$xvfb" 2>/dev/null || true' EXIT
 fi
 status=0
 rm -rf TestResults && mkdir -p TestResults
