@@ -63,6 +63,14 @@ namespace GridExtensions
             return -1;
         }
 
+        public System.Drawing.Color BackColor { get { return grid.BackColor; } set { grid.BackColor = value; } }
+        public System.Drawing.Color ForeColor { get { return grid.ForeColor; } set { grid.ForeColor = value; } }
+        public System.Drawing.Point Location { get { return grid.Location; } set { grid.Location = value; } }
+        public System.Drawing.Size Size { get { return grid.Size; } set { grid.Size = value; } }
+        public int TabIndex { get { return grid.TabIndex; } set { grid.TabIndex = value; } }
+        /// <summary>The control holding the grid cells: the grid itself.</summary>
+        public System.Windows.Forms.Control Parent { get { return grid; } }
+
         public void CancelEdit() { grid.CurrentCell.CancelEdit(); }
         public void Refresh() { grid.Refresh(); }
     }
