@@ -34,6 +34,45 @@ Public Class MasterBaseNew
     ''' Stays 0, the Integer default, until assigned.
     ''' </summary>
     Public LastSavedRecordID As Integer
+
+    ''' <summary>
+    ''' Key of the record on screen; empty or 0 while a new, unsaved record is shown.
+    ''' </summary>
+    Public Property ID() As Object
+    ''' <summary>
+    ''' True while a screen fills its controls, so their change handlers do nothing.
+    ''' </summary>
+    Protected mLoadingData As Boolean
+    ''' <summary>
+    ''' The screen's working tables (class, numbering, declaration rows) handed to the save.
+    ''' </summary>
+    Protected dsMaster As New DataSet
+    ''' <summary>
+    ''' The control that gets focus after a save or load, and the one used instead after a cancel.
+    ''' </summary>
+    Protected controlToFocus As Control
+    Protected controlToFocusOnCancel As Control
+    Protected buttonSavePressed As Boolean
+
+    ' Looks of the screen's caption and command buttons, set by the designers (stored).
+    Public Property BuildShortCuts() As Boolean
+    Public Property CaptionForeColor() As System.Drawing.Color
+    Public Property CommandButtonAlign() As System.Drawing.ContentAlignment
+    Public Property CommandButtonHeight() As Integer
+    Public Property CommandButtonsVisible() As Boolean
+    Public Property DisplaySearchInFooter() As Boolean
+    Public Property ResizableForm() As Boolean
+    Public Property ShowInformationMessageBox() As Boolean
+    Public Property ShowOpenButtonLeft() As Integer
+    Public Property ShowOpenButtonTop() As Integer
+    Public Property ShowOpenButtonVisible() As Boolean
+    Public Property ShowSaveButtonLeft() As Integer
+    Public Property ShowSaveButtonTop() As Integer
+    Public Property ShowSaveButtonVisible() As Boolean
+    Public Property ShowSearchButtonLeft() As Integer
+    Public Property ShowSearchButtonTop() As Integer
+    Public Property ShowSearchButtonVisible() As Boolean
+    Public Property ShowShortcutInCaption() As Boolean
 #Region "Toolbar enum and functions"
 
     ''' <summary>
@@ -357,6 +396,14 @@ Public Class MasterBaseNew
     ''' </summary>
     Protected Overridable Sub Notify(ByVal title As String, ByVal message As String, ByVal ctl As Control, Optional ByVal ico As BalloonCS.BalloonIcon = BalloonCS.BalloonIcon.Info, Optional ByVal timeout As Integer = 3000)
 
+    End Sub
+
+    ''' <summary>
+    ''' Shows message at ctl as an error mark; focusControl moves the focus there.
+    ''' </summary>
+    Protected Sub NotifyUser(ByVal message As String, ByVal ctl As Control, ByVal focusControl As Boolean)
+        SetError(ctl, message)
+        If focusControl Then ctl.Focus()
     End Sub
 
     Protected Sub ClearError(ByVal ctl As Object)

@@ -548,7 +548,7 @@ Partial Class frmVoucherType
         CancelButton = Nothing
         CaptionForeColor = System.Drawing.Color.Black
         ClientSize = New System.Drawing.Size(679, 661)
-        CommandButtonAlign = System.Windows.Forms.ContentAlignment.MiddleCenter
+        CommandButtonAlign = System.Drawing.ContentAlignment.MiddleCenter
         CommandButtonHeight = 22
         CommandButtonsVisible = True
         Controls.Add(txtNoOfCopies)
