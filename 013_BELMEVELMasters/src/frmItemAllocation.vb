@@ -3,6 +3,19 @@ Imports BELMEVEL.Common.Trace
 Imports Syncfusion.Windows.Forms.Grid
 Imports TPPIAPI
 Partial Public Class frmItemAllocation
+    ''' <summary>
+    ''' Back colour of cells the user may edit; other cells take the grid's non-editable colour.
+    ''' </summary>
+    Private ReadOnly clrEditableCell As Color = SystemColors.Window
+    Private ReadOnly Property clrNoneditableCell() As Color
+        Get
+            Return grd.NonEditableCellBackColor
+        End Get
+    End Property
+    ''' <summary>
+    ''' Set while the screen fills the grid itself, so the cell checks are skipped.
+    ''' </summary>
+    Private SuppressValidation As Boolean
     Private Shared ReadOnly log As log4net.ILog = log4net.LogManager.GetLogger(GetType(frmItemAllocation))
     Private sBaseUnit As String
     Public lbl_ActualQuantity As System.Windows.Forms.Label

@@ -19,6 +19,10 @@ Public Class frmMachineDefinition
     Implements IDataEntry
     Implements IWindowID
     Implements IMultiUserSecurity
+    ''' <summary>
+    ''' True while the screen lays its panels out on resize, so the handler does not run again.
+    ''' </summary>
+    Private IsResizing As Boolean
 
 #Region "Private Variables"
     ''' <summary>

@@ -6,6 +6,10 @@ Imports System.ComponentModel
 Partial Friend Class frmScenario
 	Inherits MasterBaseNew
 	Implements IMultiUserSecurity, IDataEntry, IWindowID
+    ''' <summary>
+    ''' True while the include/exclude lists differ from what was loaded or saved.
+    ''' </summary>
+    Private bIsDirty As Boolean
 
 	''' <summary>
 	''' The scenario being edited. FillIncludeExcludeList and the underview combo query both

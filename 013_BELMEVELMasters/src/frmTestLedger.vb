@@ -4,6 +4,23 @@ Partial Public Class frmTestLedger
     Implements IDataEntry
     Implements IWindowID
     Implements IMultiUserSecurity
+    ' Working tables of the ledger screen: ledgers, groups, the ledgers used for aliases, and the
+    ' rows appended for the ledger being saved.
+    Private mLedgerDataTable As DataTable
+    Private mGroupDataTable As DataTable
+    Private initializationTable As DataTable
+    Private m_ledger As DataTable
+    ''' <summary>
+    ''' Name and key of the ledger picked in the under-view list, and its row position.
+    ''' </summary>
+    Private mName As String
+    Private mKey As Integer
+    Private RecordPosition As Integer
+    Private IsDefaultViewEnabled As Boolean
+    Private AttachFormEvents As Boolean
+    Private BeginMasters As Boolean
+    Private Error_Occoured As Boolean
+    Private ErrorInControl As Boolean
     ''' <summary>
     ''' ReadOnly fields can only be set in a constructor, and New does not set these, so they hold
     ''' Nothing.

@@ -12,6 +12,12 @@ Imports BELMEVEL.MultiLingual
 ''' </summary>
 Public Class frmVoucherType
     Implements IDataEntry, IWindowID, IMultiUserSecurity
+    ' Save state: the saved voucher type's key (-1 before the first save), whether the screen was
+    ' opened from a data entry, and whether the caller must refresh its masters on close.
+    Private iId As Integer = -1
+    Private isCalledFromDataEntry As Boolean
+    Private mbRefreshParentWhenClosing As Boolean
+    Private mbModuleMastersChanged As Boolean
 
 #Region "Global Declarations & Enums"
     Private StoreForm As Hashtable

@@ -4,6 +4,10 @@ Imports System.ComponentModel
 Partial Public Class frmWorkCenter
     Inherits MasterBaseNew
     Implements IDataEntry, IWindowID, IMultiUserSecurity
+    ''' <summary>
+    ''' True once the name typed matches an existing work centre in the under-view list.
+    ''' </summary>
+    Private ItemInList As Boolean
 
     ''' <summary>
     ''' The record being edited. It is replaced whenever a positive ID is selected, and every
