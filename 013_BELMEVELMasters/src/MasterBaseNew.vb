@@ -73,6 +73,9 @@ Public Class MasterBaseNew
     Public Property ShowSearchButtonTop() As Integer
     Public Property ShowSearchButtonVisible() As Boolean
     Public Property ShowShortcutInCaption() As Boolean
+    Public Property ShowProgress() As Boolean
+    Public Property ShowSplash() As Boolean
+    Public Property ShowSearchPanel() As Boolean
 #Region "Toolbar enum and functions"
 
     ''' <summary>

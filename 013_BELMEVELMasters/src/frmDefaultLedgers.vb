@@ -8,6 +8,16 @@ Imports BELMEVEL.Utility
 
 Partial Friend Class frmDefaultLedgers
     Inherits BaseDialog2
+    ''' <summary>
+    ''' Tells the user why the entry was refused; with a grid, the message shows at its current cell.
+    ''' </summary>
+    Private Sub ShowErrorMessage(ByVal message As String, Optional ByVal g As GridExtensions.DataEntryGrid = Nothing)
+        If g Is Nothing Then
+            MsgBox(message, MsgBoxStyle.Exclamation)
+        Else
+            g.Notify("", message, g.Row, g.Col)
+        End If
+    End Sub
 
 #Region "Windows Form Designer generated code "
 
