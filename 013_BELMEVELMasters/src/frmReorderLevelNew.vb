@@ -1,15 +1,8 @@
 Partial Public Class frmReorderLevelNew
+
     Inherits MasterBaseNew
     Implements IDataEntry
     Implements IWindowID
-
-    ''' <summary>
-    ''' Stock group whose items are shown (-1: none yet), the reorder rows fetched for it, and the
-    ''' minimum order quantities merged into them.
-    ''' </summary>
-    Private m_iStockGroupID As Integer = -1
-    Private dttblReorder As DataTable
-    Private dttblMinOrderQty As DataTable
 
     ''' <summary>
     ''' Runs once when the form opens. dtID must exist before any grid validation or FillData writes
