@@ -24,12 +24,49 @@ Partial Class MasterBaseNew
     Private WithEvents lblQuickHelp As System.Windows.Forms.Label
     Private WithEvents Label2 As System.Windows.Forms.Label
     Private WithEvents txtDummySaveHandler As System.Windows.Forms.TextBox
+    ''' <summary>
+    ''' The panel that holds a screen's own entry controls, and the hidden-by-default strip with the
+    ''' master's name box that a screen shows when it needs it.
+    ''' </summary>
+    Protected WithEvents pnlOuterSub As System.Windows.Forms.Panel
+    Protected WithEvents pnlMasterName As System.Windows.Forms.Panel
+    Protected WithEvents txtName As System.Windows.Forms.TextBox
 #Region " Windows Form Designer generated code "
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
-
+        Me.pnlOuterSub = New System.Windows.Forms.Panel
+        Me.pnlMasterName = New System.Windows.Forms.Panel
+        Me.txtName = New System.Windows.Forms.TextBox
+        Me.pnlMasterName.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'txtName
+        '
+        Me.txtName.Location = New System.Drawing.Point(8, 4)
+        Me.txtName.Name = "txtName"
+        '
+        'pnlMasterName
+        '
+        Me.pnlMasterName.Controls.Add(Me.txtName)
+        Me.pnlMasterName.Dock = System.Windows.Forms.DockStyle.Top
+        Me.pnlMasterName.Height = 28
+        Me.pnlMasterName.Name = "pnlMasterName"
+        Me.pnlMasterName.Visible = False
+        '
+        'pnlOuterSub
+        '
+        Me.pnlOuterSub.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.pnlOuterSub.Name = "pnlOuterSub"
+        '
+        'MasterBaseNew
+        '
+        Me.Controls.Add(Me.pnlOuterSub)
+        Me.Controls.Add(Me.pnlMasterName)
+        Me.pnlOuterSub.SendToBack()
+        Me.pnlMasterName.ResumeLayout(False)
+        Me.ResumeLayout(False)
     End Sub
 
 #End Region

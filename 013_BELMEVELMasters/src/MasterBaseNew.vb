@@ -189,7 +189,7 @@ Public Class MasterBaseNew
     ''' </summary>
     Public Sub New()
         MyBase.New()
-
+        InitializeComponent()
     End Sub
 
     Private Sub DeleteTrackRecordWhenCreateNewCall(ByVal MasterID As Integer)
