@@ -149,6 +149,15 @@ Public Class MasterBaseNew
         End Set
     End Property
 
+    ''' <summary>
+    ''' IsAddMode as a mode: CreateNewMode while adding, else AlterMode.
+    ''' </summary>
+    Public ReadOnly Property FormMode() As Masters.EnumFormMode
+        Get
+            Return If(bIsAddMode, Masters.EnumFormMode.CreateNewMode, Masters.EnumFormMode.AlterMode)
+        End Get
+    End Property
+
     Public Property ShowCreateNew() As Boolean
         Get
             Return mShowCreateNew
