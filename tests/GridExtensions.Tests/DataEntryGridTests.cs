@@ -56,5 +56,37 @@ namespace GridExtensions.Tests
             grid.RemoveRowsIfEndOfList(3, "AB");
             Assert.Equal(3, grid.RowCount);
         }
+    
+
+        [Fact]
+        public void BoundTableColumnsSitUnderTheirHeadingsAndEditsGoBack()
+        {
+            DataEntryGrid grid = new DataEntryGrid();
+            grid.ColCount = 3;
+            grid.SetHeaderName(1, "ID");
+            grid.SetHeaderName(3, "Class");
+            System.Data.DataTable dt = new System.Data.DataTable();
+            grid.AddColumn(dt, "ID", typeof(int));
+            grid.AddColumn(dt, "Class", typeof(string));
+            Assert.Equal(1, dt.Columns["ID"].Ordinal);
+            Assert.Equal(3, dt.Columns["Class"].Ordinal);
+            dt.Rows.Add(null, 7, null, "Retail");
+            grid.Connect(dt, "ID");
+            Assert.Equal("Retail", grid.GetData(1, 3));
+            grid[1, 3].Text = "Wholesale";
+            grid.UpdateData();
+            Assert.Equal("Wholesale", dt.Rows[0]["Class"]);
+            Assert.Equal(7, dt.Rows[0]["ID"]);
+        }
+
+        [Fact]
+        public void SetReadOnlyCellLocksAndUnlocks()
+        {
+            DataEntryGrid grid = EntryGrid();
+            grid.SetReadOnlyCell(1, 2);
+            Assert.True(grid[1, 2].ReadOnly);
+            grid.SetReadOnlyCell(1, 2, true);
+            Assert.False(grid[1, 2].ReadOnly);
+        }
     }
 }
