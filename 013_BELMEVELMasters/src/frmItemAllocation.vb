@@ -296,10 +296,10 @@ End Structure
 
     Private Sub StyleBlankRow(ByVal iRow As Integer)
         Try
-            grd.Row(iRow).Cells(ITEM_ECOL.Rate).ReadOnly = False
-            grd.Row(iRow).Cells(ITEM_ECOL.Rate).BackColor = clrEditableCell
-            grd.Row(iRow).Cells(ITEM_ECOL.ActualQty).ReadOnly = False
-            grd.Row(iRow).Cells(ITEM_ECOL.ActualQty).BackColor = clrEditableCell
+            grd(iRow, ITEM_ECOL.Rate).ReadOnly = False
+            grd(iRow, ITEM_ECOL.Rate).BackColor = clrEditableCell
+            grd(iRow, ITEM_ECOL.ActualQty).ReadOnly = False
+            grd(iRow, ITEM_ECOL.ActualQty).BackColor = clrEditableCell
 
             ' Rows.Count is used as a Boolean, so this runs only when at least one unit row
             ' exists.
@@ -307,12 +307,12 @@ End Structure
                 ' Extra becomes editable only when there is more than one unit. With a single
                 ' unit, the Per column is locked instead.
                 If Me.dtUnits.Rows.Count > 1 Then
-                    grd.Row(iRow).Cells(ITEM_ECOL.Extra).ReadOnly = False
-                    grd.Row(iRow).Cells(ITEM_ECOL.Extra).Enabled = True
-                    grd.Row(iRow).Cells(ITEM_ECOL.Extra).BackColor = clrEditableCell
-                    grd.Row(iRow).Cells(ITEM_ECOL.Extra).ReadOnly = False
+                    grd(iRow, ITEM_ECOL.Extra).ReadOnly = False
+                    grd(iRow, ITEM_ECOL.Extra).Enabled = True
+                    grd(iRow, ITEM_ECOL.Extra).BackColor = clrEditableCell
+                    grd(iRow, ITEM_ECOL.Extra).ReadOnly = False
                 Else
-                    grd.Row(iRow).Cells(ITEM_ECOL.Per).ReadOnly = True
+                    grd(iRow, ITEM_ECOL.Per).ReadOnly = True
                 End If
             End If
         Catch ex As Exception
@@ -328,8 +328,8 @@ End Structure
                 ' For items with an additional unit, the Extra cell is locked and drawn as
                 ' non-editable.
                 If StockItem.HasAdditionalUnit Then
-                    grd.Row(iRow).Cells(ITEM_ECOL.Extra).ReadOnly = True
-                    grd.Row(iRow).Cells(ITEM_ECOL.Extra).BackColor = clrNoneditableCell
+                    grd(iRow, ITEM_ECOL.Extra).ReadOnly = True
+                    grd(iRow, ITEM_ECOL.Extra).BackColor = clrNoneditableCell
                 End If
 
             End If
@@ -574,8 +574,8 @@ End Structure
                 StyleColumns(grd, ITEM_ECOL.Extra, ITEM_ECOL.Rate, ITEM_ECOL.Per, ITEM_ECOL.Discount, ITEM_ECOL.Amount)
 
                 StyleReadOnlyColumns(grd, False, ITEM_ECOL.Rate, ITEM_ECOL.Amount, ITEM_ECOL.ActualQty)
-                grd.Row(iRow).Cells(ITEM_ECOL.Discount).ReadOnly = False
-                grd.Row(iRow).Cells(ITEM_ECOL.Discount).BackColor = clrEditableCell
+                grd(iRow, ITEM_ECOL.Discount).ReadOnly = False
+                grd(iRow, ITEM_ECOL.Discount).BackColor = clrEditableCell
 
                 'It will append new red when appendgridrow is performed
                 grd.Distinct(ITEM_ECOL.Discount, True, , , 5)

@@ -20,6 +20,13 @@ Public Class frmMachineDefinition
     Implements IWindowID
     Implements IMultiUserSecurity
     ''' <summary>
+    ''' Clears a combo's selection and text.
+    ''' </summary>
+    Private Sub ResetCombo(ByVal cbo As ComboBox)
+        cbo.SelectedIndex = -1
+        cbo.Text = String.Empty
+    End Sub
+    ''' <summary>
     ''' True while the screen lays its panels out on resize, so the handler does not run again.
     ''' </summary>
     Private IsResizing As Boolean
