@@ -335,6 +335,16 @@ Public Class MasterBaseNew
         grd(rowIndex, colIndex).ReadOnly = readOnlyCell
     End Sub
 
+    ''' <summary>
+    ''' Fills the under-view list with the rows of sql, showing displayMember and keeping valueMember.
+    ''' </summary>
+    Protected Overloads Sub FillUnderViewCombo(ByVal sql As String, ByVal displayMember As String, ByVal valueMember As String)
+        Dim dt As DataTable = ConWin.GetDataTable(sql)
+        cmbUnderView.DisplayMember = displayMember
+        cmbUnderView.ValueMember = valueMember
+        cmbUnderView.DataSource = dt
+    End Sub
+
     ''' <summary>Shows a message against a control.</summary>
     Protected Sub ShowInGrid(ByVal ctl As Control, ByVal message As String)
         SetError(ctl, message)

@@ -2,6 +2,28 @@ Imports TPPIAPI
 Imports GridExtensions
 Imports Common.Grid
 Partial Public Class frmRateOfExchange : Inherits MasterBaseNew : Implements IDataEntry : Implements IWindowID
+  ''' <summary>
+  ''' Heads grid column colIndex on the header row (captionFields: a further heading on the title
+  ''' row), marks it read-only or hidden, and sizes it (width 0 leaves the width alone). A format
+  ''' such as "99.99" shows its numbers with that many decimals.
+  ''' </summary>
+  Private Sub AddColumn(ByVal g As GridExtensions.DataEntryGrid, ByVal colIndex As Integer, ByVal caption As String, Optional ByVal format As String = "", Optional ByVal readOnlyColumn As Boolean = False, Optional ByVal hidden As Boolean = False, Optional ByVal width As Integer = 0, Optional ByVal captionFields As String() = Nothing)
+    If g.ColCount < colIndex Then g.ColCount = colIndex
+    If g.RowCount < EROW.Header Then g.RowCount = EROW.Header
+    g(EROW.Header, colIndex).Text = caption
+    If captionFields IsNot Nothing Then g(EROW.Title, colIndex).Text = String.Join(" ", captionFields)
+    If format.Contains(".") Then g.SetColumnFormat(colIndex, "N" & (format.Length - format.IndexOf(".") - 1))
+    g.Cols(colIndex).AllowEdit = Not readOnlyColumn
+    g.Cols(colIndex).Hidden = hidden
+    If width > 0 Then g.ColWidths(colIndex) = width
+  End Sub
+
+  ''' <summary>
+  ''' A column kept for the row's key but not shown.
+  ''' </summary>
+  Private Sub AddHidden(ByVal g As GridExtensions.DataEntryGrid, ByVal colIndex As Integer)
+    AddColumn(g, colIndex, "", hidden:=True)
+  End Sub
 
   Private dtCurrencies As DataTable
 
