@@ -26,6 +26,8 @@ Partial Class frmMRPList
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmMRPList))
         Me.grd = New DevExpress.XtraGrid.GridControl
         Me.grdView = New DevExpress.XtraGrid.Views.Grid.GridView
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        Me.mnuPopUp = New System.Windows.Forms.ContextMenu
         CType(Me.grd, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.grdView, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -79,4 +81,6 @@ Partial Class frmMRPList
     End Sub
     Friend WithEvents grd As DevExpress.XtraGrid.GridControl
     Friend WithEvents grdView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents mnuPopUp As System.Windows.Forms.ContextMenu
 End Class
