@@ -282,7 +282,7 @@ Partial Public Class frmReorderLevel
                 grd.Item(dRow, ECOL.Name) = "Minimum Order Qty"
         End Select
 
-        grd.SetStyle(dRow, dRow, "Col_NonCellContent", GridCellStyle.NonCellContent, "ID")
+        grd.SetStyle(dRow, dRow, "Col_NonCellContent", GridExtensions.GridCellStyle.NonCellContent, "ID")
     End Sub
     ''' <summary>
     ''' With IsRemove set, this drops the row's dtID entry so the row is no longer tied to an item
@@ -300,7 +300,7 @@ Partial Public Class frmReorderLevel
                 dtID.Rows.Remove(dr(0))
             End If
         End If
-        grd.SetStyle(dRow, dRow, "Col_NonCellContent", GridCellStyle.NonCellContent, "ID")
+        grd.SetStyle(dRow, dRow, "Col_NonCellContent", GridExtensions.GridCellStyle.NonCellContent, "ID")
     End Sub
 
     ''' <summary>
@@ -325,7 +325,7 @@ Partial Public Class frmReorderLevel
             End If
         End If
 
-        grd.SetStyle(dRow, dRow, "Col_NonCellContent", GridCellStyle.NonCellContent, "ID")
+        grd.SetStyle(dRow, dRow, "Col_NonCellContent", GridExtensions.GridCellStyle.NonCellContent, "ID")
     End Sub
     Private Sub Style_RoundingLimit(ByVal dRow As Integer, ByVal IsRemove As Boolean)
 
@@ -346,7 +346,7 @@ Partial Public Class frmReorderLevel
             End If
         End If
 
-        grd.SetStyle(dRow, dRow, "Col_NonCellContent", GridCellStyle.NonCellContent, "ID")
+        grd.SetStyle(dRow, dRow, "Col_NonCellContent", GridExtensions.GridCellStyle.NonCellContent, "ID")
 
     End Sub
 
