@@ -34,6 +34,50 @@ Public Class MasterBaseNew
     ''' Stays 0, the Integer default, until assigned.
     ''' </summary>
     Public LastSavedRecordID As Integer
+
+    ''' <summary>
+    ''' Key of the record on screen; empty or 0 while a new, unsaved record is shown.
+    ''' </summary>
+    Public Property ID() As Object
+    ''' <summary>
+    ''' True while a screen fills its controls, so their change handlers do nothing.
+    ''' </summary>
+    Protected mLoadingData As Boolean
+    ''' <summary>
+    ''' The screen's working tables (class, numbering, declaration rows) handed to the save.
+    ''' </summary>
+    Protected dsMaster As New DataSet
+    ''' <summary>
+    ''' The control that gets focus after a save or load, and the one used instead after a cancel.
+    ''' </summary>
+    Protected controlToFocus As Control
+    Protected controlToFocusOnCancel As Control
+    Protected buttonSavePressed As Boolean
+
+    ' Looks of the screen's caption and command buttons, set by the designers (stored).
+    Public Property BuildShortCuts() As Boolean
+    Public Property CaptionForeColor() As System.Drawing.Color
+    Public Property CommandButtonAlign() As System.Drawing.ContentAlignment
+    Public Property CommandButtonHeight() As Integer
+    Public Property CommandButtonsVisible() As Boolean
+    Public Property DisplaySearchInFooter() As Boolean
+    Public Property ResizableForm() As Boolean
+    Public Property ShowInformationMessageBox() As Boolean
+    Public Property ShowOpenButtonLeft() As Integer
+    Public Property ShowOpenButtonTop() As Integer
+    Public Property ShowOpenButtonVisible() As Boolean
+    Public Property ShowSaveButtonLeft() As Integer
+    Public Property ShowSaveButtonTop() As Integer
+    Public Property ShowSaveButtonVisible() As Boolean
+    Public Property ShowSearchButtonLeft() As Integer
+    Public Property ShowSearchButtonTop() As Integer
+    Public Property ShowSearchButtonVisible() As Boolean
+    Public Property ShowShortcutInCaption() As Boolean
+    Public Property ShowProgress() As Boolean
+    Public Property ShowSplash() As Boolean
+    Public Property ShowSearchPanel() As Boolean
+    Public Property State() As MasterBaseState
+    Public Property WindowID() As String
 #Region "Toolbar enum and functions"
 
     ''' <summary>
@@ -107,6 +151,15 @@ Public Class MasterBaseNew
         End Set
     End Property
 
+    ''' <summary>
+    ''' IsAddMode as a mode: CreateNewMode while adding, else AlterMode.
+    ''' </summary>
+    Public ReadOnly Property FormMode() As Masters.EnumFormMode
+        Get
+            Return If(bIsAddMode, Masters.EnumFormMode.CreateNewMode, Masters.EnumFormMode.AlterMode)
+        End Get
+    End Property
+
     Public Property ShowCreateNew() As Boolean
         Get
             Return mShowCreateNew
@@ -147,7 +200,7 @@ Public Class MasterBaseNew
     ''' </summary>
     Public Sub New()
         MyBase.New()
-
+        InitializeComponent()
     End Sub
 
     Private Sub DeleteTrackRecordWhenCreateNewCall(ByVal MasterID As Integer)
@@ -284,6 +337,16 @@ Public Class MasterBaseNew
         grd(rowIndex, colIndex).ReadOnly = readOnlyCell
     End Sub
 
+    ''' <summary>
+    ''' Fills the under-view list with the rows of sql, showing displayMember and keeping valueMember.
+    ''' </summary>
+    Protected Overloads Sub FillUnderViewCombo(ByVal sql As String, ByVal displayMember As String, ByVal valueMember As String)
+        Dim dt As DataTable = ConWin.GetDataTable(sql)
+        cmbUnderView.DisplayMember = displayMember
+        cmbUnderView.ValueMember = valueMember
+        cmbUnderView.DataSource = dt
+    End Sub
+
     ''' <summary>Shows a message against a control.</summary>
     Protected Sub ShowInGrid(ByVal ctl As Control, ByVal message As String)
         SetError(ctl, message)
@@ -357,6 +420,14 @@ Public Class MasterBaseNew
     ''' </summary>
     Protected Overridable Sub Notify(ByVal title As String, ByVal message As String, ByVal ctl As Control, Optional ByVal ico As BalloonCS.BalloonIcon = BalloonCS.BalloonIcon.Info, Optional ByVal timeout As Integer = 3000)
 
+    End Sub
+
+    ''' <summary>
+    ''' Shows message at ctl as an error mark; focusControl moves the focus there.
+    ''' </summary>
+    Protected Sub NotifyUser(ByVal message As String, ByVal ctl As Control, ByVal focusControl As Boolean)
+        SetError(ctl, message)
+        If focusControl Then ctl.Focus()
     End Sub
 
     Protected Sub ClearError(ByVal ctl As Object)

@@ -1,8 +1,15 @@
 Partial Public Class frmReorderLevel
-
     Inherits MasterBaseNew
     Implements IDataEntry
     Implements IWindowID
+
+    ''' <summary>
+    ''' Stock group whose items are shown (-1: none yet), the reorder rows fetched for it, and the
+    ''' minimum order quantities merged into them.
+    ''' </summary>
+    Private m_iStockGroupID As Integer = -1
+    Private dttblReorder As DataTable
+    Private dttblMinOrderQty As DataTable
 
     ''' <summary>
     ''' Runs once when the form opens. dtID must exist before any grid validation or FillData writes
@@ -275,7 +282,7 @@ Partial Public Class frmReorderLevel
                 grd.Item(dRow, ECOL.Name) = "Minimum Order Qty"
         End Select
 
-        grd.SetStyle(dRow, dRow, "Col_NonCellContent", GridCellStyle.NonCellContent, "ID")
+        grd.SetStyle(dRow, dRow, "Col_NonCellContent", GridExtensions.GridCellStyle.NonCellContent, "ID")
     End Sub
     ''' <summary>
     ''' With IsRemove set, this drops the row's dtID entry so the row is no longer tied to an item
@@ -293,7 +300,7 @@ Partial Public Class frmReorderLevel
                 dtID.Rows.Remove(dr(0))
             End If
         End If
-        grd.SetStyle(dRow, dRow, "Col_NonCellContent", GridCellStyle.NonCellContent, "ID")
+        grd.SetStyle(dRow, dRow, "Col_NonCellContent", GridExtensions.GridCellStyle.NonCellContent, "ID")
     End Sub
 
     ''' <summary>
@@ -318,7 +325,7 @@ Partial Public Class frmReorderLevel
             End If
         End If
 
-        grd.SetStyle(dRow, dRow, "Col_NonCellContent", GridCellStyle.NonCellContent, "ID")
+        grd.SetStyle(dRow, dRow, "Col_NonCellContent", GridExtensions.GridCellStyle.NonCellContent, "ID")
     End Sub
     Private Sub Style_RoundingLimit(ByVal dRow As Integer, ByVal IsRemove As Boolean)
 
@@ -339,7 +346,7 @@ Partial Public Class frmReorderLevel
             End If
         End If
 
-        grd.SetStyle(dRow, dRow, "Col_NonCellContent", GridCellStyle.NonCellContent, "ID")
+        grd.SetStyle(dRow, dRow, "Col_NonCellContent", GridExtensions.GridCellStyle.NonCellContent, "ID")
 
     End Sub
 
