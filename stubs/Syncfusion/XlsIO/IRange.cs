@@ -8,6 +8,12 @@ namespace Syncfusion.XlsIO
 
         string Text { get; set; }
 
+        /// <summary>The first cell's value: its text, or null when the cell is empty.</summary>
+        object ExtendedValue { get; set; }
+
+        /// <summary>The cell at row and column (from 1) counted from the block's top-left cell.</summary>
+        IRange Range(int row, int column);
+
         IStyle CellStyle { get; set; }
 
         ExcelHAlign HorizontalAlignment { get; set; }

@@ -10,6 +10,9 @@ namespace Syncfusion.XlsIO
 
         IRange UsedRange { get; }
 
+        /// <summary>The sheet's rows, first row at index 0, up to the last row holding a cell.</summary>
+        IRange[] Rows { get; }
+
         void Activate();
     }
 }

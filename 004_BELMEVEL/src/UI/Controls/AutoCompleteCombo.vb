@@ -179,5 +179,116 @@ Public Class AutoCompleteCombo
     End Sub
 #End Region
 
+#Region " Settings and helpers the master screens use "
+    Private bSilent As Boolean
+
+    ''' <summary>Raised (F5) when the list should be loaded again; the screen refills it.</summary>
+    Public Event RequestRefresh As EventHandler
+
+    ''' <summary>The value of the selected item (its text when the list has no values); setting it selects that item.</summary>
+    Public Property Value As Object
+        Get
+            Return ComboValue
+        End Get
+        Set(ByVal value As Object)
+            ComboValue = If(value Is Nothing, "", CStr(value))
+        End Set
+    End Property
+
+    ''' <summary>The table the list is bound to (Nothing when it is not bound to a table).</summary>
+    Public ReadOnly Property DataTable As DataTable
+        Get
+            Return TryCast(DataSource, DataTable)
+        End Get
+    End Property
+
+    ''' <summary>The items of the list.</summary>
+    Public ReadOnly Property List As IList
+        Get
+            Return Items
+        End Get
+    End Property
+
+    ''' <summary>Selects the item with this value without raising SelectedIndexChanged.</summary>
+    Public Property SelectedValueSilent As Object
+        Get
+            Return SelectedValue
+        End Get
+        Set(ByVal value As Object)
+            bSilent = True
+            Try
+                SelectedValue = value
+            Finally
+                bSilent = False
+            End Try
+        End Set
+    End Property
+
+    ''' <summary>The index last left with the entry saved; screens keep it to go back to.</summary>
+    Public Property LastSucccessfulSelectedIndex As Integer = -1
+    Public Property TabCycle As Object
+    Public Property BorderStyle As BorderStyle
+    Public Property ColOneWidth As Integer
+    Public Property ColTwoWidth As Integer
+    Public Property RowCount As Integer
+    Public Property TextFeed As Object
+    Public Property cmbMain As ComboBox
+    Public Property cmbOne As ComboBox
+    Public Property cmbPrimary As ComboBox
+    Public Property cmbTwo As ComboBox
+    Public Property Caption As String
+    Public Property CaptionHeight As Integer
+    Public Property Columns As Short
+    Public Property CurrentTable As DataTable
+    Public Property DropDownAlign As LeftRightAlignment
+    Public Property Hierarchy As Short
+    Public Property NullText As String
+    Public Property NumberFormatInfoMember As Object
+    Public Property Probation As Boolean
+    Public Property RowHeadersVisible As Boolean
+    Public Property CreateTable As Boolean
+    Public Property ItemDataEvent As String
+    Public Property Field_DisplayMember As String
+    Public Property Field_ValueMember As String
+    Public Property Item_AccessIDField As String
+    Public Property Item_IDField As String
+    Public Property Item_ParentValueMember As Object
+
+    ''' <summary>Turns matching on typed text on or off (and the drop-down while typing).</summary>
+    Public Sub SetAutoComplete(ByVal column As Integer, ByVal bAutoComplete As Boolean, Optional ByVal bAutoDropdown As Boolean = False)
+        AutoComplete = bAutoComplete
+        AutoDropdown = bAutoDropdown
+    End Sub
+
+    ''' <summary>Enter moves on to the next control of the form.</summary>
+    Public Sub AutoCompleteCombo_KeyDown(ByVal combo As AutoCompleteCombo, ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter AndAlso combo.FindForm() IsNot Nothing Then
+            combo.FindForm().SelectNextControl(combo, True, True, True, True)
+        End If
+    End Sub
+
+    ''' <summary>Shows CurrentTable in the list, with Field_DisplayMember and Field_ValueMember.</summary>
+    Public Sub Populate_Combo()
+        DataSource = Nothing
+        DisplayMember = Field_DisplayMember
+        ValueMember = Field_ValueMember
+        DataSource = CurrentTable
+    End Sub
+
+    ''' <summary>Shows the bound list again after its data changed.</summary>
+    Public Sub SynchronizeData()
+        RefreshItems()
+    End Sub
+
+    Protected Overrides Sub OnSelectedIndexChanged(ByVal e As EventArgs)
+        If Not bSilent Then MyBase.OnSelectedIndexChanged(e)
+    End Sub
+
+    Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+        MyBase.OnKeyDown(e)
+        If e.KeyCode = Keys.F5 Then RaiseEvent RequestRefresh(Me, EventArgs.Empty)
+    End Sub
+#End Region
+
 End Class
 End Namespace

@@ -38,6 +38,17 @@ namespace Syncfusion.XlsIO.Implementation
             set { ForEach(c => c.Text = value); }
         }
 
+        public object ExtendedValue
+        {
+            get { string t = sheet.Cell(row1, col1).Text; return string.IsNullOrEmpty(t) ? null : t; }
+            set { Text = value == null ? null : Convert.ToString(value); }
+        }
+
+        public IRange Range(int row, int column)
+        {
+            return new RangeImpl(sheet, row1 + row - 1, col1 + column - 1, row1 + row - 1, col1 + column - 1);
+        }
+
         public IStyle CellStyle
         {
             get

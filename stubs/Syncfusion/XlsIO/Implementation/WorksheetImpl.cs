@@ -36,6 +36,18 @@ namespace Syncfusion.XlsIO.Implementation
             }
         }
 
+        public IRange[] Rows
+        {
+            get
+            {
+                int last = 0;
+                foreach (long key in Cells.Keys) last = System.Math.Max(last, (int)(key >> 20));
+                IRange[] rows = new IRange[last];
+                for (int r = 1; r <= last; r++) rows[r - 1] = new RangeImpl(this, r, 1, r, 16384);
+                return rows;
+            }
+        }
+
         /// <summary>Makes this the sheet shown first; the stand-in keeps no window state.</summary>
         public void Activate()
         {
