@@ -374,6 +374,36 @@ Public Class LCMaster
     End Sub
 #End Region
 
+#Region " Material receiving details "
+    Public Property GoodReceivedQty As Decimal Implements ILCMaster.GoodReceivedQty
+    Public Property DateOfGoodsReceived As Nullable(Of Date) Implements ILCMaster.DateOfGoodsReceived
+    Public Property DateDocSendToPort As Nullable(Of Date) Implements ILCMaster.DateDocSendToPort
+    Public Property CurrencyFixingDate As Nullable(Of Date) Implements ILCMaster.CurrencyFixingDate
+    Public Property CurrencyRate As Decimal Implements ILCMaster.CurrencyRate
+    Public Property LocalCurrency As Integer Implements ILCMaster.LocalCurrency
+    Public Property CommInvoiceQty As Decimal Implements ILCMaster.CommInvoiceQty
+    Public Property CommInvoiceValue As Decimal Implements ILCMaster.CommInvoiceValue
+    Public Property CustomInvoiceValue As Decimal Implements ILCMaster.CustomInvoiceValue
+    Public Property BillOfEntryDate As Nullable(Of Date) Implements ILCMaster.BillOfEntryDate
+    Public Property BillOfEntryNo As String Implements ILCMaster.BillOfEntryNo
+    Public Property ClearingDate As Nullable(Of Date) Implements ILCMaster.ClearingDate
+    Public Property InvCoverNoteNo As String Implements ILCMaster.InvCoverNoteNo
+    Public Property BLAWBCNDate As Nullable(Of Date) Implements ILCMaster.BLAWBCNDate
+    Public Property BLAWBCNNo As String Implements ILCMaster.BLAWBCNNo
+    Public Property PortOfLoading As String Implements ILCMaster.PortOfLoading
+    Public Property CFCompany As String Implements ILCMaster.CFCompany
+    Public Property VesselName As String Implements ILCMaster.VesselName
+    Public Property VoyageNo As String Implements ILCMaster.VoyageNo
+    Public Property CommercialInvNo As String Implements ILCMaster.CommercialInvNo
+    Public Property CommercialInvDate As Nullable(Of Date) Implements ILCMaster.CommercialInvDate
+    Public Property CurrencyName As String Implements ILCMaster.CurrencyName
+
+    ''' <summary>The rows of this LC's transaction details (its TransactionDetails view's table).</summary>
+    Public Function GetTransactionDetails() As DataTable Implements ILCMaster.GetTransactionDetails
+        Return TransactionDetails.DataTable
+    End Function
+#End Region
+
 End Class
 #End Region
 

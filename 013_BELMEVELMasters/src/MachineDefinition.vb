@@ -417,6 +417,47 @@ Public Class MachineDefinition
 
 #End Region
 
+#Region "Columns"
+    Public Property MACHINE_DEFINITION As String Implements IMachineDefinition.MACHINE_DEFINITION
+    Public Property MACHINE_CATEGORY_ID As Integer Implements IMachineDefinition.MACHINE_CATEGORY_ID
+    Public Property LOCATION_ID As Integer Implements IMachineDefinition.LOCATION_ID
+    Public Property VENDOR_ID As Integer Implements IMachineDefinition.VENDOR_ID
+    Public Property WARRANTY_PERIOD_ID As Integer Implements IMachineDefinition.WARRANTY_PERIOD_ID
+    Public Property INSTALLATION_DATE As String Implements IMachineDefinition.INSTALLATION_DATE
+    Public Property SERIAL_NUMBER As String Implements IMachineDefinition.SERIAL_NUMBER
+    Public Property MODEL_YEAR As String Implements IMachineDefinition.MODEL_YEAR
+    Public Property MAINTENANCE_PROCEDURE As String Implements IMachineDefinition.MAINTENANCE_PROCEDURE
+    Public Property MAINTENANCE_OP_COST As String Implements IMachineDefinition.MAINTENANCE_OP_COST
+    Public Property MAINTENANCE_OP_COST_PER As String Implements IMachineDefinition.MAINTENANCE_OP_COST_PER
+    Public Property MAINTENANCE_OP_COST_EFFECTIVE_DATE As String Implements IMachineDefinition.MAINTENANCE_OP_COST_EFFECTIVE_DATE
+    Public Property MAINTENANCE_PIECE_COST As String Implements IMachineDefinition.MAINTENANCE_PIECE_COST
+    Public Property MAINTENANCE_PIECE_COST_EFFECTIVE_DATE As String Implements IMachineDefinition.MAINTENANCE_PIECE_COST_EFFECTIVE_DATE
+    Public Property MAINTENANCE_FIXED_OH_AMOUNT As Boolean Implements IMachineDefinition.MAINTENANCE_FIXED_OH_AMOUNT
+    Public Property MAINTENANCE_FIXED_OH_PERCENTAGE As Boolean Implements IMachineDefinition.MAINTENANCE_FIXED_OH_PERCENTAGE
+    Public Property MAINTENANCE_FIXED_OH_VALUE As String Implements IMachineDefinition.MAINTENANCE_FIXED_OH_VALUE
+    Public Property MAINTENANCE_FIXED_OH_PER As String Implements IMachineDefinition.MAINTENANCE_FIXED_OH_PER
+    Public Property MAINTENANCE_FIXED_OH_EFFECTIVE_DATE As String Implements IMachineDefinition.MAINTENANCE_FIXED_OH_EFFECTIVE_DATE
+    Public Property MAINTENANCE_VARIABLE_OH_AMOUNT As Boolean Implements IMachineDefinition.MAINTENANCE_VARIABLE_OH_AMOUNT
+    Public Property MAINTENANCE_VARIABLE_OH_PERCENTAGE As Boolean Implements IMachineDefinition.MAINTENANCE_VARIABLE_OH_PERCENTAGE
+    Public Property MAINTENANCE_VARIABLE_OH_VALUE As String Implements IMachineDefinition.MAINTENANCE_VARIABLE_OH_VALUE
+    Public Property MAINTENANCE_VARIABLE_OH_PER As String Implements IMachineDefinition.MAINTENANCE_VARIABLE_OH_PER
+    Public Property MAINTENANCE_VARIABLE_OH_EFFECTIVE_DATE As String Implements IMachineDefinition.MAINTENANCE_VARIABLE_OH_EFFECTIVE_DATE
+
+    ''' <summary>The machine's columns as one GENERIC_MASTER element (the column values as attributes).</summary>
+    Public Function INSERT_GENERIC_MASTER() As String Implements IMachineDefinition.INSERT_GENERIC_MASTER
+        Dim x As New XElement("GENERIC_MASTER", New XAttribute("TABLE", "MACHINE_DEFINITION"))
+        For Each p As Reflection.PropertyInfo In GetType(IMachineDefinition).GetProperties()
+            If p.Name.ToUpperInvariant() = p.Name Then x.Add(New XAttribute(p.Name, If(p.GetValue(Me, Nothing), "")))
+        Next
+        Return x.ToString()
+    End Function
+
+    ''' <summary>The audit element for the machine: which row and when.</summary>
+    Public Function INSERT_GENERIC_AUDIT() As String Implements IMachineDefinition.INSERT_GENERIC_AUDIT
+        Return New XElement("GENERIC_AUDIT", New XAttribute("TABLE", "MACHINE_DEFINITION"), New XAttribute("MACHINE_DEFINITION", If(MACHINE_DEFINITION, "")), New XAttribute("DATE", Date.Now.ToString("s"))).ToString()
+    End Function
+#End Region
+
 End Class
 
 ''' <summary>

@@ -51,6 +51,31 @@ Public Interface ILCMaster
     Function CreateIndentInformationRow() As ILCIndentInformation
 #End Region
 
+    ''' <summary>The material receiving details the LC screens fill (a date is Nothing until it is set).</summary>
+    Property GoodReceivedQty() As Decimal
+    Property DateOfGoodsReceived() As Nullable(Of Date)
+    Property DateDocSendToPort() As Nullable(Of Date)
+    Property CurrencyFixingDate() As Nullable(Of Date)
+    Property CurrencyRate() As Decimal
+    Property LocalCurrency() As Integer
+    Property CommInvoiceQty() As Decimal
+    Property CommInvoiceValue() As Decimal
+    Property CustomInvoiceValue() As Decimal
+    Property BillOfEntryDate() As Nullable(Of Date)
+    Property BillOfEntryNo() As String
+    Property ClearingDate() As Nullable(Of Date)
+    Property InvCoverNoteNo() As String
+    Property BLAWBCNDate() As Nullable(Of Date)
+    Property BLAWBCNNo() As String
+    Property PortOfLoading() As String
+    Property CFCompany() As String
+    Property VesselName() As String
+    Property VoyageNo() As String
+    Property CommercialInvNo() As String
+    Property CommercialInvDate() As Nullable(Of Date)
+    Property CurrencyName() As String
+    ''' <summary>The LC's transaction rows (purchase order amounts in base and transaction currency).</summary>
+    Function GetTransactionDetails() As DataTable
 End Interface
 
 Public Interface ILCMasterView

@@ -96,6 +96,35 @@ Public Interface IMachineDefinition
 
 #End Region
 
+    ''' <summary>The machine's columns as the screen writes them (IDs of the picked lists, dates as GetDateString text).</summary>
+    Property MACHINE_DEFINITION() As String
+    Property MACHINE_CATEGORY_ID() As Integer
+    Property LOCATION_ID() As Integer
+    Property VENDOR_ID() As Integer
+    Property WARRANTY_PERIOD_ID() As Integer
+    Property INSTALLATION_DATE() As String
+    Property SERIAL_NUMBER() As String
+    Property MODEL_YEAR() As String
+    Property MAINTENANCE_PROCEDURE() As String
+    Property MAINTENANCE_OP_COST() As String
+    Property MAINTENANCE_OP_COST_PER() As String
+    Property MAINTENANCE_OP_COST_EFFECTIVE_DATE() As String
+    Property MAINTENANCE_PIECE_COST() As String
+    Property MAINTENANCE_PIECE_COST_EFFECTIVE_DATE() As String
+    Property MAINTENANCE_FIXED_OH_AMOUNT() As Boolean
+    Property MAINTENANCE_FIXED_OH_PERCENTAGE() As Boolean
+    Property MAINTENANCE_FIXED_OH_VALUE() As String
+    Property MAINTENANCE_FIXED_OH_PER() As String
+    Property MAINTENANCE_FIXED_OH_EFFECTIVE_DATE() As String
+    Property MAINTENANCE_VARIABLE_OH_AMOUNT() As Boolean
+    Property MAINTENANCE_VARIABLE_OH_PERCENTAGE() As Boolean
+    Property MAINTENANCE_VARIABLE_OH_VALUE() As String
+    Property MAINTENANCE_VARIABLE_OH_PER() As String
+    Property MAINTENANCE_VARIABLE_OH_EFFECTIVE_DATE() As String
+    ''' <summary>The XML message that inserts the machine as a generic master row.</summary>
+    Function INSERT_GENERIC_MASTER() As String
+    ''' <summary>The XML message of the audit row that goes with INSERT_GENERIC_MASTER.</summary>
+    Function INSERT_GENERIC_AUDIT() As String
 End Interface
 
 Public Interface IMachineDefinitionView

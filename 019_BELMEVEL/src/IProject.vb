@@ -32,6 +32,15 @@ Public Interface IProject
 
 #End Region
 
+    Property EstimatedStartDate() As Date
+    Property EstimatedCompletionDate() As Date
+    Property EstimatedEndDate() As Date
+    Property StatusId() As Integer
+    Property UnderId() As Integer
+    ReadOnly Property HasChanges() As Boolean
+    Function IsValidData() As Boolean
+    ''' <summary>The window ID of the project screen, for the event manager.</summary>
+    ReadOnly Property PrimeWindowID() As String
 End Interface
 Public Interface IProjectView
     Inherits IBaseMasterView

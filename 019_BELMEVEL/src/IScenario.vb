@@ -32,6 +32,8 @@ Public Interface IScenario
     ReadOnly Property ScenariosVoucherTypeLists() As IScenariosVoucherTypeView
 #End Region
 
+    Property ID() As Integer
+    Property logicalID() As String
 End Interface
 
 Public Interface IScenarioView

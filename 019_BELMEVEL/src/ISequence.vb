@@ -35,6 +35,14 @@ Public Interface ISequence
     Sub SaveAs(ByVal newName As Integer)
 #End Region
 
+    Property Sequence() As ISequence
+    Property SequenceNumber() As String
+    ''' <summary>Loads the sequence's own values.</summary>
+    Sub Populate()
+    ''' <summary>Forgets the saved copy of the values kept for undo.</summary>
+    Sub ClearMemento()
+    ''' <summary>Every sequence, ordered by pOrderBy; pPopulate loads each one's values.</summary>
+    Function SelectAll(Optional ByVal pOrderBy As String = "", Optional ByVal pPopulate As Boolean = False) As IList
 End Interface
 
 Public Interface ISequenceView

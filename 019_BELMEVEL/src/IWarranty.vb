@@ -10,4 +10,6 @@ Public Interface IWarranty
     ReadOnly Property RemoteID() As String
     Sub SaveAs(ByVal newName As String)
     ReadOnly Property View() As IWarrantyView
+    ''' <summary>The warranty periods (WARRANTY_PERIOD_ID, WARRANTY_PERIOD).</summary>
+    Function GetWarranty() As DataTable
 End Interface

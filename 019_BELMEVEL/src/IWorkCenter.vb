@@ -23,4 +23,14 @@ Public Interface IWorkCenter
     Sub SaveAs(ByVal newName As String)
     Function CreateWorkCenterDetail() As IWorkCenterDetail
     ReadOnly Property WorkCenterDetail() As IWorkCenterDetailView
+    ''' <summary>The machines of the work centre (their rows and DB headers).</summary>
+    ReadOnly Property Machine() As Object
+    ''' <summary>How many machine rows the work centre has.</summary>
+    ReadOnly Property Count() As Integer
+    Property WorkCenterName() As String
+    Property ShiftStartTime() As String
+    ''' <summary>Each Set... checks the value and, when it is valid, sets it; False when it is refused.</summary>
+    Function SetWorkCenterName(ByVal value As String) As Boolean
+    Function SetDescription(ByVal value As String) As Boolean
+    Function SetOutsourced(ByVal value As Boolean) As Boolean
 End Interface
