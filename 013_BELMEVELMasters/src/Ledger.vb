@@ -1160,4 +1160,94 @@ Partial Public Class Ledger
 
 #End Region
 
+#Region " Columns by name (older screens) "
+    Public Property ID() As Integer Implements ILedger.ID
+        Get
+            Return GetColumnValue("ID", 0)
+        End Get
+        Set(ByVal value As Integer)
+            SetColumnValue("ID", value)
+        End Set
+    End Property
+
+    Public Property BankDetailsID() As Integer Implements ILedger.BankDetailsID
+        Get
+            Return GetColumnValue("BankDetailsID", 0)
+        End Get
+        Set(ByVal value As Integer)
+            SetColumnValue("BankDetailsID", value)
+        End Set
+    End Property
+
+    Public Property GroupsID() As Integer Implements ILedger.GroupsID
+        Get
+            Return GetColumnValue("GroupsID", 0)
+        End Get
+        Set(ByVal value As Integer)
+            SetColumnValue("GroupsID", value)
+        End Set
+    End Property
+
+    Public Property InterestDetailsRangeID() As Integer Implements ILedger.InterestDetailsRangeID
+        Get
+            Return GetColumnValue("InterestDetailsRangeID", 0)
+        End Get
+        Set(ByVal value As Integer)
+            SetColumnValue("InterestDetailsRangeID", value)
+        End Set
+    End Property
+
+    Public Property LastModifiedBy() As String Implements ILedger.LastModifiedBy
+        Get
+            Return GetColumnValue("LastModifiedBy", "")
+        End Get
+        Set(ByVal value As String)
+            SetColumnValue("LastModifiedBy", value)
+        End Set
+    End Property
+
+    Public Property ParentID() As Integer Implements ILedger.ParentID
+        Get
+            Return GetColumnValue("ParentID", 0)
+        End Get
+        Set(ByVal value As Integer)
+            SetColumnValue("ParentID", value)
+        End Set
+    End Property
+
+    Public Property ExCiseDetailsID() As Integer Implements ILedger.ExCiseDetailsID
+        Get
+            Return GetColumnValue("ExCiseDetailsID", 0)
+        End Get
+        Set(ByVal value As Integer)
+            SetColumnValue("ExCiseDetailsID", value)
+        End Set
+    End Property
+
+    Public Property GroupNo() As Integer Implements ILedger.GroupNo
+        Get
+            Return GetColumnValue("GroupNo", 0)
+        End Get
+        Set(ByVal value As Integer)
+            SetColumnValue("GroupNo", value)
+        End Set
+    End Property
+
+    Public Sub SetField(ByVal fieldName As String, ByVal value As Object) Implements ILedger.SetField
+        SetColumnValue(fieldName, value)
+    End Sub
+
+    Public Function CreateNewTemplate(Optional ByVal source As Object = Nothing) As ILedger Implements ILedger.CreateNewTemplate
+        Return New Ledger(CType(Me.View, LedgerView))
+    End Function
+
+    Public Function GetAttachments() As IList Implements ILedger.GetAttachments
+        Dim list As New AttachmentCollection
+        For i As Integer = 0 To Attachment.Count - 1
+            list.Add(CType(Attachment.GetEntity(i), Attachment))
+        Next
+        Return list
+    End Function
+#End Region
+
 End Class

@@ -351,7 +351,7 @@ Public Class StockItemValueList
         MyBase.Save(id)
         ' Requires m_view and its OwnerEntity to be set. An entity built without a view fails
         ' here, before any insert.
-        logger.Debug(" Saving Stock Item Value List for stock item " & m_view.OwnerEntity.ID)
+        logger.Debug(" Saving Stock Item Value List for stock item " & m_view.OwnerEntity.PrimaryKey)
         Dim m_stockitemobj As New TableBuilder
         ' The id passed in becomes the owner column. It must be the owning stock item's ID,
         ' because the view matches rows on this same column.

@@ -1491,4 +1491,27 @@ Imports TPPIAPI
     End Sub
 #End Region
 
+#Region " Units and attachments the item screens read "
+    ''' <summary>The decimal places of the base unit (0 without one).</summary>
+    Public ReadOnly Property BaseUnitDecimalPlaces() As Integer Implements IStockItem.BaseUnitDecimalPlaces
+        Get
+            If BaseUnitOfMeasure Is Nothing Then Return 0
+            Return BaseUnitOfMeasure.DecimalPlaces
+        End Get
+    End Property
+
+    ''' <summary>True when the item has an additional unit of measure.</summary>
+    Public Function HasAdditionalUnit() As Boolean Implements IStockItem.HasAdditionalUnit
+        Return AdditionalUnitOfMeasure IsNot Nothing
+    End Function
+
+    Public Function GetAttachments() As IList Implements IStockItem.GetAttachments
+        Dim list As New AttachmentCollection
+        For i As Integer = 0 To Attachment.Count - 1
+            list.Add(CType(Attachment.GetEntity(i), Attachment))
+        Next
+        Return list
+    End Function
+#End Region
+
 End Class

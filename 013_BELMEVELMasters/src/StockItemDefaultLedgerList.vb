@@ -300,7 +300,7 @@ Public Class StockItemDefaultLedgerList
         XML = XML & "<TAX_CLASSIFICATION>" & Me.TaxClassification & "</TAX_CLASSIFICATION>"
         ' With no ledger, the LEDGER element is still written, with an empty ALTER_ID attribute. A
         ' reader must treat '' as "no ledger".
-        XML = XML & "<LEDGER ALTER_ID='" & If(Me.Ledger Is Nothing, "", CStr(Me.Ledger.ID)) & "'></LEDGER>"
+        XML = XML & "<LEDGER ALTER_ID='" & If(Me.Ledger Is Nothing, "", CStr(Me.Ledger.PrimaryKey)) & "'></LEDGER>"
         XML = XML & "</DEFLEDGERLIST>"
         XML = XML & "</XRoot>"
         Return XML

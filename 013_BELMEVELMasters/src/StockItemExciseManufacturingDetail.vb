@@ -135,7 +135,7 @@ Public Class StockItemExciseManufacturingDetail
         XML = XML & "<EXCISETYPE>"
         XML = XML & "<ID>" & Me.Id & "</ID>"
         ' With no duty type, an empty ALTER_ID attribute is written and the element is kept.
-        XML = XML & "<TYPEOFDUTY ALTER_ID='" & If(Me.TypeOfDuty Is Nothing, "", CStr(Me.TypeOfDuty.ID)) & "'></TYPEOFDUTY>"
+        XML = XML & "<TYPEOFDUTY ALTER_ID='" & If(Me.TypeOfDuty Is Nothing, "", CStr(Me.TypeOfDuty.PrimaryKey)) & "'></TYPEOFDUTY>"
         XML = XML & "<RATEOFDUTY>" & Me.RateOfDuty & "</RATEOFDUTY>"
         XML = XML & "<METHODOFCALCULATION>" & Me.MethodOfCalculation & "</METHODOFCALCULATION>"
         XML = XML & "</EXCISETYPE>"

@@ -133,7 +133,7 @@ Public Class StockItemSubstitute
         Xml = Xml & "<ID>" & Me.ID & "</ID>"
         Xml = Xml & "<RANK>" & Me.Rank & "</RANK>"
         ' With no substitute item, SBID is still written, with an empty ALTER_ID attribute.
-        Xml = Xml & "<SBID ALTER_ID='" & If(Me.SubstituteStockItem Is Nothing, "", CStr(Me.SubstituteStockItem.Id)) & "'></SBID>"
+        Xml = Xml & "<SBID ALTER_ID='" & If(Me.SubstituteStockItem Is Nothing, "", CStr(Me.SubstituteStockItem.PrimaryKey)) & "'></SBID>"
         Xml = Xml & "</SUBS>"
         Xml = Xml & "</XRoot>"
         Return Xml

@@ -214,6 +214,26 @@ Partial Public Class VoucherClassGroupView : Inherits BaseChildView : Implements
     Public Overrides Sub Delete()
 
     End Sub
+#Region " Column names "
+    Public ReadOnly Property ClassGroupID() As String Implements IVoucherClassGroupView.ClassGroupID
+        Get
+            Return "ClassGroupID"
+        End Get
+    End Property
+
+    Public ReadOnly Property Include() As String Implements IVoucherClassGroupView.Include
+        Get
+            Return "Include"
+        End Get
+    End Property
+
+    Private ReadOnly Property OwnerOfRows() As IBaseEntity Implements IVoucherClassGroupView.Owner
+        Get
+            Return Owner
+        End Get
+    End Property
+#End Region
+
 End Class
 #End Region
 
@@ -555,6 +575,86 @@ Partial Public Class VoucherClassLedgerView : Inherits BaseChildView : Implement
     Public Overrides Sub Delete()
 
     End Sub
+#Region " Column names "
+    Public ReadOnly Property IsDefault() As String Implements IVoucherClassLedgerView.IsDefault
+        Get
+            Return "IsDefault"
+        End Get
+    End Property
+
+    Public ReadOnly Property IsPercent() As String Implements IVoucherClassLedgerView.IsPercent
+        Get
+            Return "IsPercent"
+        End Get
+    End Property
+
+    Public ReadOnly Property LedgerFromItem() As String Implements IVoucherClassLedgerView.LedgerFromItem
+        Get
+            Return "LedgerFromItem"
+        End Get
+    End Property
+
+    Public ReadOnly Property LedgerID() As String Implements IVoucherClassLedgerView.LedgerID
+        Get
+            Return "LedgerID"
+        End Get
+    End Property
+
+    Public ReadOnly Property OverrideDefault() As String Implements IVoucherClassLedgerView.OverrideDefault
+        Get
+            Return "OverrideDefault"
+        End Get
+    End Property
+
+    Public ReadOnly Property Percent() As String Implements IVoucherClassLedgerView.Percent
+        Get
+            Return "Percent"
+        End Get
+    End Property
+
+    Public ReadOnly Property RemoveIfZero() As String Implements IVoucherClassLedgerView.RemoveIfZero
+        Get
+            Return "RemoveIfZero"
+        End Get
+    End Property
+
+    Public ReadOnly Property RoundingLimit() As String Implements IVoucherClassLedgerView.RoundingLimit
+        Get
+            Return "RoundingLimit"
+        End Get
+    End Property
+
+    Public ReadOnly Property RoundingMethod() As String Implements IVoucherClassLedgerView.RoundingMethod
+        Get
+            Return "RoundingMethod"
+        End Get
+    End Property
+
+    Public ReadOnly Property TaxClass() As String Implements IVoucherClassLedgerView.TaxClass
+        Get
+            Return "TaxClass"
+        End Get
+    End Property
+
+    Public ReadOnly Property TypeOfCalculation() As String Implements IVoucherClassLedgerView.TypeOfCalculation
+        Get
+            Return "TypeOfCalculation"
+        End Get
+    End Property
+
+    Public ReadOnly Property UnitID() As String Implements IVoucherClassLedgerView.UnitID
+        Get
+            Return "UnitID"
+        End Get
+    End Property
+
+    Private ReadOnly Property OwnerOfRows() As IBaseEntity Implements IVoucherClassLedgerView.Owner
+        Get
+            Return Owner
+        End Get
+    End Property
+#End Region
+
 End Class
 #End Region
 

@@ -180,4 +180,43 @@ Public Class VoucherPOSLedgerView : Inherits BaseChildView : Implements IVoucher
         Return New VoucherPOSLedger(Me, row)
     End Function
 #End Region
+#Region " Column names "
+    Public ReadOnly Property IsDefault() As String Implements IVoucherPOSLedgerView.IsDefault
+        Get
+            Return "IsDefault"
+        End Get
+    End Property
+
+    Public ReadOnly Property LedgerID() As String Implements IVoucherPOSLedgerView.LedgerID
+        Get
+            Return "LedgerID"
+        End Get
+    End Property
+
+    Public ReadOnly Property Percentage() As String Implements IVoucherPOSLedgerView.Percentage
+        Get
+            Return "Percentage"
+        End Get
+    End Property
+
+    Public ReadOnly Property RoundingLimit() As String Implements IVoucherPOSLedgerView.RoundingLimit
+        Get
+            Return "RoundingLimit"
+        End Get
+    End Property
+
+    Public ReadOnly Property RoundingMethod() As String Implements IVoucherPOSLedgerView.RoundingMethod
+        Get
+            Return "RoundingMethod"
+        End Get
+    End Property
+
+    Public ReadOnly Property TypeOfLedger() As String Implements IVoucherPOSLedgerView.TypeOfLedger
+        Get
+            Return "TypeOfLedger"
+        End Get
+    End Property
+
+#End Region
+
 End Class

@@ -176,4 +176,19 @@ Partial Public Class VoucherPrefixView : Inherits BaseChildView : Implements IVo
         Return SQLFactory.GetVoucherPrefix(ZERO_VALUE)
     End Function
 #End Region
+#Region " Column names "
+    Public ReadOnly Property Particulars() As String Implements IVoucherPrefixView.Particulars
+        Get
+            Return "Particulars"
+        End Get
+    End Property
+
+    Public ReadOnly Property RestartFrom() As String Implements IVoucherPrefixView.RestartFrom
+        Get
+            Return "RestartFrom"
+        End Get
+    End Property
+
+#End Region
+
 End Class

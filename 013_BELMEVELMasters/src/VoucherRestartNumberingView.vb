@@ -49,4 +49,25 @@ Public Class VoucherRestartNumberingView
     End Function
 #End Region
 
+#Region " Column names "
+    Public ReadOnly Property Particulars() As String Implements IVoucherRestartNumberingView.Particulars
+        Get
+            Return "Particulars"
+        End Get
+    End Property
+
+    Public ReadOnly Property RestartFrom() As String Implements IVoucherRestartNumberingView.RestartFrom
+        Get
+            Return "RestartFrom"
+        End Get
+    End Property
+
+    Public ReadOnly Property StartingNo() As String Implements IVoucherRestartNumberingView.StartingNo
+        Get
+            Return "StartingNo"
+        End Get
+    End Property
+
+#End Region
+
 End Class

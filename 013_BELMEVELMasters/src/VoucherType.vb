@@ -677,6 +677,56 @@ Imports Extension
         MyBase.Dispose(True)
     End Sub
 
+#Region " Settings the voucher type screens read and write "
+    Public Property VoucherClassList As Object Implements IVoucherType.VoucherClassList
+    Public Property NumberingDetails As Object Implements IVoucherType.NumberingDetails
+    Public Property DeclarationDetails As Object Implements IVoucherType.DeclarationDetails
+    Public Property Settings_Setup As Object Implements IVoucherType.Settings_Setup
+    Public Property PosMethod As Object Implements IVoucherType.PosMethod
+    Public Property SalesMethod As Object Implements IVoucherType.SalesMethod
+    Public Property Vch_type As Object Implements IVoucherType.Vch_type
+    Public Property LastUpdateDate As Date Implements IVoucherType.LastUpdateDate
+    Public Property TypeOfVoucher As Integer Implements IVoucherType.TypeOfVoucher
+    Public Property ItemId As Integer Implements IVoucherType.ItemId
+
+    ''' <summary>The voucher type's key.</summary>
+    Public ReadOnly Property Id As Integer
+        Get
+            Return PrimaryKey
+        End Get
+    End Property
+
+    ''' <summary>Same as NumberOfCopies.</summary>
+    Public Property CopiesCount As Integer Implements IVoucherType.CopiesCount
+        Get
+            Return NumberOfCopies
+        End Get
+        Set(ByVal value As Integer)
+            NumberOfCopies = value
+        End Set
+    End Property
+
+    ''' <summary>Same as PrinterName.</summary>
+    Public Property Printer As String Implements IVoucherType.Printer
+        Get
+            Return PrinterName
+        End Get
+        Set(ByVal value As String)
+            PrinterName = value
+        End Set
+    End Property
+
+    ''' <summary>Same as Abbreviation.</summary>
+    Public Property ShortTitle As String Implements IVoucherType.ShortTitle
+        Get
+            Return Abbreviation
+        End Get
+        Set(ByVal value As String)
+            Abbreviation = value
+        End Set
+    End Property
+#End Region
+
 End Class
 
 ''' <summary>

@@ -295,6 +295,21 @@ Public Interface ILedger
 
 #End Region
 
+    ''' <summary>Columns of the ledger row the older screens read and set by name.</summary>
+    Property ID() As Integer
+    Property BankDetailsID() As Integer
+    Property GroupsID() As Integer
+    Property InterestDetailsRangeID() As Integer
+    Property LastModifiedBy() As String
+    Property ParentID() As Integer
+    Property ExCiseDetailsID() As Integer
+    Property GroupNo() As Integer
+    ''' <summary>Sets a column of the ledger row by its name.</summary>
+    Sub SetField(ByVal fieldName As String, ByVal value As Object)
+    ''' <summary>A new, unsaved ledger to fill in (source: a ledger whose settings it starts from, or Nothing).</summary>
+    Function CreateNewTemplate(Optional ByVal source As Object = Nothing) As ILedger
+    ''' <summary>The ledger's attachments (each with FileName and Id).</summary>
+    Function GetAttachments() As IList
 End Interface
 
 

@@ -259,6 +259,10 @@ Public Interface IStockItem
     Function CreateAttributeDetailRow() As IStockItemAttributeDetail
 #End Region
 
+    ReadOnly Property BaseUnitDecimalPlaces() As Integer
+    Function HasAdditionalUnit() As Boolean
+    ''' <summary>The item's attachments (each with FileName and Id).</summary>
+    Function GetAttachments() As IList
 End Interface
 
 Public Interface IStockItemView

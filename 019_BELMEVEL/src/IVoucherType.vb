@@ -65,4 +65,20 @@ Public Interface IVoucherType
     Property StockGroup() As IStockGroup
     Property StockCategory() As IStockCategory
     Property SelectionCriteria() As String
+    ''' <summary>The class, numbering and declaration lists saved with the type, and the POS settings (their own list objects).</summary>
+    Property VoucherClassList() As Object
+    Property NumberingDetails() As Object
+    Property DeclarationDetails() As Object
+    Property Settings_Setup() As Object
+    Property PosMethod() As Object
+    Property SalesMethod() As Object
+    Property Vch_type() As Object
+    Property LastUpdateDate() As Date
+    Property TypeOfVoucher() As Integer
+    ''' <summary>The voucher type's ID as the save gives it back.</summary>
+    Property ItemId() As Integer
+    ''' <summary>Same as NumberOfCopies, PrinterName and Abbreviation.</summary>
+    Property CopiesCount() As Integer
+    Property Printer() As String
+    Property ShortTitle() As String
 End Interface
