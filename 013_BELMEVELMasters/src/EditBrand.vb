@@ -7,7 +7,7 @@ Public Class EditBrand
     Private view As IBrandView
     Public Function GetData() As System.Data.DataTable Implements IEditMasters.GetData
         dt = GetDataTable("select * from tblBrand")
-        Return Nothing
+        Return dt
     End Function
     Public Sub LayoutData(ByRef GridView1 As DevExpress.XtraGrid.Views.Grid.GridView) Implements IEditMasters.LayoutData
 

@@ -10,7 +10,7 @@ Public Class EditCurrency
     End Function
     Public Function GetData() As System.Data.DataTable Implements IEditMasters.GetData
         dt = GetDataTable("select * from tblCurrency")
-        Return Nothing
+        Return dt
     End Function
     Public Sub LayoutData(ByRef GridView1 As DevExpress.XtraGrid.Views.Grid.GridView) Implements IEditMasters.LayoutData
 

@@ -11,7 +11,7 @@ Public Class EditGodowns
     End Function
     Public Function GetData() As System.Data.DataTable Implements IEditMasters.GetData
         dt = GetDataTable("select * from tblGodown")
-        Return Nothing
+        Return dt
     End Function
     Public Sub LayoutData(ByRef GridView1 As DevExpress.XtraGrid.Views.Grid.GridView) Implements IEditMasters.LayoutData
 

@@ -10,7 +10,7 @@ Public Class EditGroups
     End Function
     Public Function GetData() As System.Data.DataTable Implements IEditMasters.GetData
         dt = GetDataTable("select * from tblAccountGroup")
-        Return Nothing
+        Return dt
     End Function
 
     Public Sub LayoutData(ByRef GridView1 As DevExpress.XtraGrid.Views.Grid.GridView) Implements IEditMasters.LayoutData
