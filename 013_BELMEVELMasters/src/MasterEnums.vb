@@ -35,6 +35,10 @@ Public Enum eMaster As Integer
     Budget = 21
     VoucherType = 22
     Scenario = 23
+    ''' <summary>The statutory masters (states, tax classifications, service categories), exported together.</summary>
+    State = 24
+    TaxClassification = 25
+    ServCategory = 26
 End Enum
 
 ''' <summary>
