@@ -516,7 +516,7 @@ End Interface
 
             ' Single quotes are doubled for the filter expression. For example, O'Brien becomes
             ' 'O''Brien', so the name cannot end the string literal early.
-            newExists = Me.View.Table.Compute("COUNT(GroupGUID)", "GroupName = '" & Replace(newName, "'", "''") & "'")
+            newExists = Me.View.DataTable.Compute("COUNT(GroupGUID)", "GroupName = '" & Replace(newName, "'", "''") & "'")
             If Not newExists Is Nothing Then
                 If CType(newExists, Integer) > 0 Then
                     Throw New Exception("An Account group " & newName & " already exists.")

@@ -213,8 +213,8 @@ Public Class StockCategory
         'Check that StockCategory Name is not empty
         If Me.StockCategoryName Is Nothing OrElse Me.StockCategoryName.Trim() = String.Empty Then
             ' Rejects Nothing and whitespace-only names such as "   ". The message goes into
-            ' m_eventLog so the caller can report it.
-            m_eventLog.Add(New LogEntry("Validation Error", "StockCategory Name cannot be empty.", EventType.Error))
+            ' ErrorMessages so the caller can report it.
+            ErrorMessages.Add("StockCategory Name cannot be empty.")
             logger.Warn("StockCategory Name cannot be empty.")
             Return False
         End If
@@ -228,7 +228,7 @@ Public Class StockCategory
             ' by the loop below, which can exclude the category's own row.
             If Not stockcatView Is Nothing AndAlso stockcatView.Count > 0 AndAlso Me.IsNew Then
 
-                m_eventLog.Add(New LogEntry("Validation Error", "StockCategory with same Name already exists.", EventType.Error))
+                ErrorMessages.Add("StockCategory with same Name already exists.")
                 logger.Warn("StockCategory with same Name already exists.")
                 Return False
             End If
@@ -245,9 +245,9 @@ Public Class StockCategory
                     ' A new category clashes with any equal name. An existing one clashes only
                     ' with a different ID. For example, if ID 7 is "Raw" and ID 9 is also
                     ' "Raw", saving 7 fails, but if only ID 7 has that name, it passes.
-                    If ((Me.IsNew AndAlso m_stockcatview.Item(stockcategory).StockCategoryName = Me.StockCategoryName) OrElse _
-                        (Not Me.IsNew AndAlso m_stockcatview.Item(stockcategory).ID <> Me.ID AndAlso m_stockcatview.Item(stockcategory).StockCategoryName = Me.StockCategoryName)) Then
-                        m_eventLog.Add(New LogEntry("Validation Error", "StockCategory name already exists.", EventType.Error))
+                    If ((Me.IsNew AndAlso m_stockcatview.GetEntity(Of IStockCategory)(stockcategory).StockCategoryName = Me.StockCategoryName) OrElse _
+                        (Not Me.IsNew AndAlso m_stockcatview.GetEntity(Of IStockCategory)(stockcategory).PrimaryKey <> Me.PrimaryKey AndAlso m_stockcatview.GetEntity(Of IStockCategory)(stockcategory).StockCategoryName = Me.StockCategoryName)) Then
+                        ErrorMessages.Add("StockCategory name already exists.")
                         logger.Warn("StockCategory already exists for " + Me.StockCategoryName)
                         ' Stops at the first clash, so at most one error is logged for each
                         ' call.
@@ -348,6 +348,7 @@ End Class
 Public Class StockCategoryView
     Inherits BaseMasterView
     Implements IStockCategoryView
+    Private Shared ReadOnly logger As log4net.ILog = log4net.LogManager.GetLogger(GetType(StockCategoryView))
 
 #Region "Constructor"
     ''' <summary>

@@ -214,6 +214,7 @@ End Class
 Public Class StockItemValueList
     Inherits BaseChildEntity
     Implements IStockItemValueList
+    Private Shared ReadOnly logger As log4net.ILog = log4net.LogManager.GetLogger(GetType(StockItemValueList))
 #Region "Member Variables"
 
 #End Region

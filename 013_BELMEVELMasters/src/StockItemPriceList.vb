@@ -154,7 +154,7 @@ Public Class StockItemPriceList
         ' price list's own view table, and returned for the caller to fill in.
         Dim newEntity As IStockItemPriceListDetail
         newEntity = New StockItemPriceListDetail(Me.StockItemPriceListDetail)
-        Me.View.Table.Rows.Add(newEntity)
+        Me.View.DataTable.Rows.Add(newEntity)
         Return newEntity
     End Function
     Public ReadOnly Property StockItemPriceListDetail() As IStockItemPriceListDetailView Implements IStockItemPriceList.StockItemPriceListDetail

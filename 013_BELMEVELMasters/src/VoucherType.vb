@@ -12,7 +12,7 @@ Imports Extension
 
 #Region " Class Ariables "
 
-    Private Shared Log As ILog = LogManager.GetLogger(GetType(VoucherTypes))
+    Private Shared Log As ILog = log4net.LogManager.GetLogger(GetType(VoucherTypes))
 
     Private mView As VoucherTypeView
 
