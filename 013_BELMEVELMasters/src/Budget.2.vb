@@ -17,15 +17,15 @@ Imports BELMEVEL.Interface.Common
 
 #Region "Constructors"
     Public Sub New(ByVal bLoadAllData As Boolean)
-        MyBase.New(TABLE_BUDGET, TABLE_BUDGET_ALIAS, SP_FETCH_BUDGETS)
+        MyBase.New(TABLE_BUDGET, TABLE_BUDGET_ALIAS, bLoadAllData)
     End Sub
 
     Public Sub New()
-        MyBase.New(TABLE_BUDGET, TABLE_BUDGET_ALIAS, SP_FETCH_BUDGETS)
+        MyBase.New(TABLE_BUDGET, TABLE_BUDGET_ALIAS)
     End Sub
 
     Public Sub New(ByVal sFilter As String)
-        MyBase.New(TABLE_BUDGET, TABLE_BUDGET_ALIAS, SP_FETCH_BUDGETS)
+        MyBase.New(TABLE_BUDGET, TABLE_BUDGET_ALIAS, sFilter)
 
     End Sub
 
