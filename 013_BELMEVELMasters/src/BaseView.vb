@@ -9,7 +9,7 @@ Imports System.Security
 ''' </summary>
 <Serializable()>
 Public MustInherit Class BaseView
-    Implements IBaseView
+    Implements IBaseView, IEnumerable
 
 #Region " Constructors "
 
@@ -450,5 +450,10 @@ Public MustInherit Class BaseView
 
 #End Region
 
+
+    ''' <summary>For Each over a view: the records it has made so far (ChildList), one per row.</summary>
+    Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
+        Return ChildList.GetEnumerator()
+    End Function
 
 End Class

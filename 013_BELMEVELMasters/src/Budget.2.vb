@@ -47,7 +47,7 @@ Imports BELMEVEL.Interface.Common
     Public Overrides Function GetByPrimaryKey(ByVal id As Integer) As Common.IBaseEntity
         Dim _budget As IBudget
         For Each _budget In Me
-            If _budget.BudgetID = id Then
+            If _budget.PrimaryKey = id Then
                 Return _budget
             End If
         Next
