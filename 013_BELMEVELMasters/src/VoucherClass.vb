@@ -177,7 +177,7 @@ Partial Public Class VoucherClassGroupView : Inherits BaseChildView : Implements
     End Sub
     Public Sub New()
         MyBase.New(Nothing, "VoucherClassGroup", "RecID")
-        IsDataLoaded = True
+        IsLoaded = True
     End Sub
 #End Region
 
@@ -538,7 +538,7 @@ Partial Public Class VoucherClassLedgerView : Inherits BaseChildView : Implement
     End Sub
     Public Sub New()
         MyBase.New(Nothing, "VoucherClassLedger", "RecID")
-        IsDataLoaded = True
+        IsLoaded = True
     End Sub
 #End Region
 
@@ -678,7 +678,7 @@ Partial Public Class VoucherClassView : Inherits BaseChildView : Implements IVou
     Public Sub New()
         MyBase.New(Nothing, "VoucherClass", "ClassID")
         ' With no owner there are no rows to load, so the view is marked as loaded at once.
-        IsDataLoaded = True
+        IsLoaded = True
     End Sub
 #End Region
 

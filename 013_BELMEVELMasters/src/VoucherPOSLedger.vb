@@ -150,7 +150,7 @@ Public Class VoucherPOSLedgerView : Inherits BaseChildView : Implements IVoucher
     Public Sub New()
         MyBase.New(Nothing, "VoucherPOSLedger", "POSLedgerID")
         ' With no owner there are no rows to load, so the view is marked as loaded at once.
-        IsDataLoaded = True
+        IsLoaded = True
     End Sub
 #End Region
 

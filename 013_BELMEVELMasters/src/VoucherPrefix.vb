@@ -141,7 +141,7 @@ Partial Public Class VoucherPrefixView : Inherits BaseChildView : Implements IVo
     Public Sub New()
         MyBase.New(Nothing, "VoucherPrefix", "PrefixID")
         ' With no owner there are no rows to load, so the view is marked as loaded at once.
-        IsDataLoaded = True
+        IsLoaded = True
     End Sub
 #End Region
 
