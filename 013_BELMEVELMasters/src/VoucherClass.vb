@@ -4,7 +4,7 @@ Imports CipCrypt
 Partial Public Class VoucherClassGroup : Inherits BaseChildEntity : Implements IVoucherClassGroup
 #Region "Constructors"
     Public Sub New(ByVal _view As VoucherClassGroupView, ByVal row As DataRow)
-        MyBase.New(_view)
+        MyBase.New(_view, row)
     End Sub
     Public Sub New(ByVal _view As VoucherClassGroupView)
         MyBase.New(_view)
@@ -242,7 +242,7 @@ End Class
 Partial Public Class VoucherClassLedger : Inherits BaseChildEntity : Implements IVoucherClassLedger
 #Region "Constructors"
     Public Sub New(ByVal _view As VoucherClassLedgerView, ByVal row As DataRow)
-        MyBase.New(_view)
+        MyBase.New(_view, row)
     End Sub
     Public Sub New(ByVal _view As VoucherClassLedgerView)
         MyBase.New(_view)

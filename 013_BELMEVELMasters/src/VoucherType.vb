@@ -553,7 +553,7 @@ Imports Extension
         SecurityHelper.DemandPermission(SecurityPermission.DeleteMasterAccess)
     End Sub
 
-    Private Function InternalIsValid() As Boolean
+    Friend Function InternalIsValid() As Boolean
         Me.CorrectErrors(CInt(Me.View.DataView.ParentVoucherTypeId))
         Return Me.mView.DataView.IsValid
     End Function
