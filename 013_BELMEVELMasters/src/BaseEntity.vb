@@ -357,6 +357,16 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
         End Get
     End Property
 
+    ''' <summary>The record's key in this company (0 for a record not stored yet).</summary>
+    Public ReadOnly Property LocalID() As Integer
+        Get
+            Return PrimaryKey
+        End Get
+    End Property
+
+    ''' <summary>What the record last asked its view to do (add, update or delete).</summary>
+    Protected Property LastCommand() As CommandOperation
+
     Public ReadOnly Property IsAddMode() As Boolean
         Get
             Return False
