@@ -584,7 +584,7 @@ End Interface
             Dim xAssociatedLedger As XElement = New XElement(tagL4AssociatedLedger)
 
             Dim xEECCode As XElement = New XElement(tagEECCode)
-            xEECCode.Value = Guid.NewGuid.ToString
+            xEECCode.Value = System.Guid.NewGuid.ToString
 
             xAssociatedLedger.Add(xEECCode)
 

@@ -410,7 +410,17 @@ Return Nothing
     ''' hierarchy still runs.
     ''' </summary>
     Protected Overridable Sub Dispose(ByVal disposing As Boolean)
+        m_IsDisposed = True
     End Sub
+
+    ''' <summary>Set once Dispose has run, so a second Dispose does nothing.</summary>
+    Protected m_IsDisposed As Boolean
+
+    Protected ReadOnly Property IsDisposed() As Boolean
+        Get
+            Return m_IsDisposed
+        End Get
+    End Property
 
 Public Sub Dispose() Implements IDisposable.Dispose
 

@@ -78,6 +78,12 @@
 #Region "Table Columns "
 
     Dim m_iAlterID As Integer
+    Dim m_sRemoteID As String
+    Dim m_sBudgetName As String
+    Dim m_ParentBudget As IBudget
+    Dim m_iParentBudget As Integer
+    Dim m_bIsProjectWise As Boolean
+    Dim m_bAutoCalculateGroup As Boolean
     Friend Property Childs() As String
         Get
             Return m_sChilds
