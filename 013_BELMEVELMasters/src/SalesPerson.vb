@@ -125,4 +125,46 @@ Imports TPPIAPI
             Return Nothing
         End Get
     End Property
+#Region " Fields and their row/XML form "
+    ' The record's columns: RemoteID, AlterID, salesperson_name, commission, commission_type.
+    Private RemoteIDm As String
+    Private AlterIDm As Integer
+    Private salesperson_namem As String
+    Private commissionm As Decimal
+    Private commission_typem As eCommissionType
+
+    ''' <summary>Fills the fields from a row of the sales person table (columns it lacks are left as they are).</summary>
+    Private Sub DoLoad(ByVal row As DataRow)
+        If row Is Nothing Then Return
+        Dim t As DataTable = row.Table
+        If t.Columns.Contains("RemoteID") AndAlso Not row.IsNull("RemoteID") Then RemoteIDm = CStr(row("RemoteID"))
+        If t.Columns.Contains("AlterID") AndAlso Not row.IsNull("AlterID") Then AlterIDm = CInt(row("AlterID"))
+        If t.Columns.Contains("salesperson_name") AndAlso Not row.IsNull("salesperson_name") Then salesperson_namem = CStr(row("salesperson_name"))
+        If t.Columns.Contains("commission") AndAlso Not row.IsNull("commission") Then commissionm = CDec(row("commission"))
+        If t.Columns.Contains("commission_type") AndAlso Not row.IsNull("commission_type") Then commission_typem = CType(CInt(row("commission_type")), eCommissionType)
+    End Sub
+
+    ''' <summary>The record as a SALESPERSON element, one child per column.</summary>
+    Private Function DoGetXML(ByVal view As SalesPersonView) As String
+        Return New XElement("SALESPERSON", _
+            New XElement("REMOTEID", If(RemoteIDm, "")), _
+            New XElement("ALTERID", AlterIDm), _
+            New XElement("SALESPERSON_NAME", If(salesperson_namem, "")), _
+            New XElement("COMMISSION", commissionm), _
+            New XElement("COMMISSION_TYPE", CInt(commission_typem))).ToString()
+    End Function
+
+    ''' <summary>Reads the fields back from DoGetXML's form; False when the text is no SALESPERSON element.</summary>
+    Private Function DoLoadXML(ByVal xml As String, ByVal view As SalesPersonView) As Boolean
+        Dim x As XElement = XElement.Parse(xml)
+        If x.Name.LocalName <> "SALESPERSON" Then Return False
+        RemoteIDm = CStr(x.Element("REMOTEID"))
+        AlterIDm = CInt(x.Element("ALTERID"))
+        salesperson_namem = CStr(x.Element("SALESPERSON_NAME"))
+        commissionm = CDec(x.Element("COMMISSION"))
+        commission_typem = CType(CInt(x.Element("COMMISSION_TYPE")), eCommissionType)
+        Return True
+    End Function
+#End Region
+
 End Class
