@@ -22,6 +22,9 @@ Public MustInherit Class BaseMasterEntity : Inherits BaseEntity : Implements IBa
 #End Region
 
 #Region "Constructors"
+    ''' <summary>The record's alter count (how many times it was changed), as the masters keep it.</summary>
+    Protected AlterIDm As Integer
+
 Public Sub New(ByVal _view As BaseView, ByVal row As DataRow)
 MyBase.New()
 Bind(_view, row)

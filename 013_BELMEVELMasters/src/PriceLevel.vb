@@ -109,4 +109,29 @@ Imports TPPIAPI
     Private Sub HasPermissionToDelete()
     End Sub
 
+#Region " Fields and their row/XML form "
+    Private NameM As String
+
+    ''' <summary>Fills the fields from a row of the price level table (columns it lacks are left as they are).</summary>
+    Private Sub DoLoad(ByVal row As DataRow)
+        If row Is Nothing Then Return
+        If row.Table.Columns.Contains("Name") AndAlso Not row.IsNull("Name") Then NameM = CStr(row("Name"))
+        If row.Table.Columns.Contains("AlterID") AndAlso Not row.IsNull("AlterID") Then AlterIDm = CInt(row("AlterID"))
+    End Sub
+
+    ''' <summary>The record as a PRICELEVEL element.</summary>
+    Private Function DoGetXML(ByVal view As PriceLevelView) As String
+        Return New XElement("PRICELEVEL", New XElement("NAME", If(NameM, "")), New XElement("ALTERID", AlterIDm)).ToString()
+    End Function
+
+    ''' <summary>Reads the fields back from DoGetXML's form; False when the text is no PRICELEVEL element.</summary>
+    Private Function DoLoadXML(ByVal xml As String, ByVal view As PriceLevelView) As Boolean
+        Dim x As XElement = XElement.Parse(xml)
+        If x.Name.LocalName <> "PRICELEVEL" Then Return False
+        NameM = CStr(x.Element("NAME"))
+        AlterIDm = CInt(x.Element("ALTERID"))
+        Return True
+    End Function
+#End Region
+
 End Class

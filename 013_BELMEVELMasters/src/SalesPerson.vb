@@ -128,7 +128,6 @@ Imports TPPIAPI
 #Region " Fields and their row/XML form "
     ' The record's columns: RemoteID, AlterID, salesperson_name, commission, commission_type.
     Private RemoteIDm As String
-    Private AlterIDm As Integer
     Private salesperson_namem As String
     Private commissionm As Decimal
     Private commission_typem As eCommissionType
