@@ -56,10 +56,10 @@ Imports TPPIAPI
     ''' </summary>
     Private Property AlterID() As Integer
         Get
-            Return MyBase.mAlterRecID
+            Return MyBase.AlterIDm
         End Get
         Set(ByVal Value As Integer)
-            MyBase.mAlterRecID = Value
+            MyBase.AlterIDm = Value
         End Set
     End Property
 
