@@ -954,14 +954,14 @@ Imports TPPIAPI
 
     Public ReadOnly Property ItemImage() As Bitmap
         Get
-            ' This reads the row through View._row directly rather than GetColumnValue. Both
+            ' This reads the row through Row directly rather than GetColumnValue. Both
             ' DBNull and Nothing mean there is no image. Any other value must be a Byte array,
             ' or the CType below throws.
-            If View._row(myView.colItemImage) IsNot DBNull.Value AndAlso View._row(myView.colItemImage) IsNot Nothing Then
+            If Row(myView.colItemImage) IsNot DBNull.Value AndAlso Row(myView.colItemImage) IsNot Nothing Then
                 ' The stored bytes are decoded again on every read, because nothing is cached
                 ' in this class. Callers that show the image repeatedly should keep the
                 ' returned Bitmap rather than reading the property each time.
-                Dim imageOrphan As Image = ImageUtility.GetImageFromBinary(CType(View._row(myView.colItemImage), Byte()))
+                Dim imageOrphan As Image = ImageUtility.GetImageFromBinary(CType(Row(myView.colItemImage), Byte()))
                 ' Bytes that do not decode to an image give Nothing here, the same result as
                 ' an empty column.
                 If imageOrphan IsNot Nothing Then
