@@ -191,7 +191,11 @@ Public Class AutoCompleteCombo
             Return ComboValue
         End Get
         Set(ByVal value As Object)
-            ComboValue = If(value Is Nothing, "", CStr(value))
+            If DataSource IsNot Nothing AndAlso ValueMember <> "" Then
+                SelectedValue = value
+            Else
+                Text = If(value Is Nothing, "", CStr(value))
+            End If
         End Set
     End Property
 
