@@ -26,6 +26,10 @@ Partial Public Class BudgetCostCentre
         End Get
     End Property
 
+    ''' <summary>The budget period the entry belongs to; the period sets it when it makes the entry.</summary>
+    Friend budgetPeriod As BudgetPeriod
+    Private m_CostCentre As ICostCentre
+
     ''' <summary>
     ''' The new view is owned by this entry's period, so budgetPeriod must be set before this runs.
     ''' </summary>
@@ -73,7 +77,7 @@ Partial Public Class BudgetCostCentre
     ''' </summary>
     Public ReadOnly Property BudgetPeriodID() As Integer Implements IBudgetCostCentre.BudgetPeriodID
         Get
-            Return Me.budgetPeriod.ID
+            Return Me.budgetPeriod.PrimaryKey
         End Get
     End Property
 

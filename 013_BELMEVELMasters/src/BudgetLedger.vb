@@ -26,6 +26,11 @@ Partial Public Class BudgetLedger
         End Get
     End Property
 
+    ''' <summary>The budget period the entry belongs to; the period sets it when it makes the entry.</summary>
+    Friend budgetPeriod As BudgetPeriod
+    Private m_CostCentre As ICostCentre
+    Private m_Ledger As ILedger
+
     ''' <summary>
     ''' The new view is owned by this entry's period, so budgetPeriod must be set before this runs.
     ''' </summary>
@@ -59,7 +64,7 @@ Partial Public Class BudgetLedger
     ''' </summary>
     Public ReadOnly Property BudgetPeriodID() As Integer Implements IBudgetLedger.BudgetPeriodID
         Get
-            Return Me.budgetPeriod.ID
+            Return Me.budgetPeriod.PrimaryKey
         End Get
     End Property
     ''' <summary>

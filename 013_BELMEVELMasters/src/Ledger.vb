@@ -53,6 +53,10 @@ Partial Public Class Ledger
         End Get
     End Property
 
+    Private m_AlterID As Integer
+    Private m_TDSDeducteeTypeID As eDeducteeType
+    Private m_TDSRateNameID As eTDSRateName
+
     ''' <summary>
     ''' Private, so the alter counter is only visible inside this class and is left out of ILedger.
     ''' </summary>
@@ -62,6 +66,7 @@ Partial Public Class Ledger
             Return m_AlterID
         End Get
         Set(ByVal value As Integer)
+            m_AlterID = value
         End Set
     End Property
     Public Property AdditionalName() As String Implements ILedger.AdditionalName
@@ -509,6 +514,7 @@ Partial Public Class Ledger
             Return m_TDSDeducteeTypeID
         End Get
         Set(ByVal value As eDeducteeType)
+            m_TDSDeducteeTypeID = value
         End Set
     End Property
 
@@ -519,6 +525,7 @@ Partial Public Class Ledger
             Return m_TDSRateNameID
         End Get
         Set(ByVal value As eTDSRateName)
+            m_TDSRateNameID = value
         End Set
     End Property
 

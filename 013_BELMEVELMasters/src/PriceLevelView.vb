@@ -53,9 +53,8 @@ Imports TPPIAPI
        End Function
 
 	Public Function GetXML() As String
-		' Export goes through Common.PriceLevelView, a separate type from this view despite
-		' the shared name.
+		' Export goes through a fresh view of all the records.
 		Dim view As PriceLevelView = New PriceLevelView
-		Return GetXML(view)
+		Return view.BaseGetXML()
 	End Function
 End Class

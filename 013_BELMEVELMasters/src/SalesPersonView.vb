@@ -47,8 +47,8 @@ Imports TPPIAPI
        End Function
 
 	Public Function GetXML() As String
-		' Export goes through Common.SalesPersonView, a different type from this view.
+		' Export goes through a fresh view of all the records.
 		Dim view As SalesPersonView = New SalesPersonView
-		Return GetXML(view)
+		Return view.BaseGetXML()
 	End Function
 End Class
