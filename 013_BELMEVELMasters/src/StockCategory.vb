@@ -335,7 +335,7 @@ Public Class StockCategory
     End Property
 
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        logger.Info("StockCategory Disposed ID: " + Me.ID.ToString())
+        logger.Info("StockCategory Disposed ID: " + Me.PrimaryKey.ToString())
     End Sub
 
 #End Region

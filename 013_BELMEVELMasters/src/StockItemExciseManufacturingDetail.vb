@@ -133,7 +133,7 @@ Public Class StockItemExciseManufacturingDetail
         Dim XML As String = ""
         XML = XML & "<XRoot>"
         XML = XML & "<EXCISETYPE>"
-        XML = XML & "<ID>" & Me.Id & "</ID>"
+        XML = XML & "<ID>" & Me.PrimaryKey & "</ID>"
         ' With no duty type, an empty ALTER_ID attribute is written and the element is kept.
         XML = XML & "<TYPEOFDUTY ALTER_ID='" & If(Me.TypeOfDuty Is Nothing, "", CStr(Me.TypeOfDuty.PrimaryKey)) & "'></TYPEOFDUTY>"
         XML = XML & "<RATEOFDUTY>" & Me.RateOfDuty & "</RATEOFDUTY>"

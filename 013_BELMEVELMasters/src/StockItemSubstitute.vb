@@ -91,7 +91,7 @@ Public Class StockItemSubstitute
                         Dim SubID As Integer = If(.IsDBNull(1), 0, CInt(.GetValue(1)))
                         ' The match is made against this record's own ID, not against
                         ' SubstituteStockItem.ID. The first match returns at once.
-                        If SubID = Me.ID Then
+                        If SubID = Me.PrimaryKey Then
                             Return True
                         End If
                     Loop
@@ -130,7 +130,7 @@ Public Class StockItemSubstitute
         Dim Xml As String = ""
         Xml = Xml & "<XRoot>"
         Xml = Xml & "<SUBS>"
-        Xml = Xml & "<ID>" & Me.ID & "</ID>"
+        Xml = Xml & "<ID>" & Me.PrimaryKey & "</ID>"
         Xml = Xml & "<RANK>" & Me.Rank & "</RANK>"
         ' With no substitute item, SBID is still written, with an empty ALTER_ID attribute.
         Xml = Xml & "<SBID ALTER_ID='" & If(Me.SubstituteStockItem Is Nothing, "", CStr(Me.SubstituteStockItem.PrimaryKey)) & "'></SBID>"
