@@ -44,4 +44,25 @@ Public NotInheritable Class CompanyConnect
             End Using
         End Using
     End Function
+    ''' <summary>Adds a row to the table: the values by column name (case ignored); columns the table lacks, and its identity columns, are left out.</summary>
+    Public Shared Sub insert(ByVal table As String, ByVal values As IDictionary(Of String, String))
+        Using cn As New SqlClient.SqlConnection(SqlClientConnectionString(Database()))
+            Using da As New SqlClient.SqlDataAdapter("SELECT * FROM [" & table.Replace("]", "]]") & "] WHERE 1 = 0", cn)
+                Dim dt As New DataTable
+                da.FillSchema(dt, SchemaType.Source)
+                Dim row As DataRow = dt.NewRow()
+                For Each kv As KeyValuePair(Of String, String) In values
+                    Dim c As DataColumn = dt.Columns(kv.Key)
+                    If c IsNot Nothing AndAlso Not c.AutoIncrement AndAlso Not c.ReadOnly Then row(c) = If(kv.Value = "" AndAlso c.DataType IsNot GetType(String), DBNull.Value, CObj(kv.Value))
+                Next
+                dt.Rows.Add(row)
+                Using cb As New SqlClient.SqlCommandBuilder(da)
+                    cb.QuotePrefix = "[" : cb.QuoteSuffix = "]"
+                    da.InsertCommand = cb.GetInsertCommand()
+                    da.Update(dt)
+                End Using
+            End Using
+        End Using
+    End Sub
+
 End Class

@@ -1346,6 +1346,7 @@ Public Class MasterXML
         OpenCompany(Company)
         IPro = New Environment()
         IPro.Process(ImportData(body))
+        Return True
     End Function
 
 
@@ -1484,6 +1485,48 @@ Public Class MasterXML
 
 #End Region
 
+#End Region
+
+#Region " Import engine "
+    ''' <summary>The static variables of a master import: the company connected at the time.</summary>
+    Private Function fetchMaster() As String
+        Return New XElement("SVCURRENTCOMPANY", If(CompanyConnect.Company, "")).ToString()
+    End Function
+
+    ''' <summary>The import request of the REQUESTDATA text.</summary>
+    Private Function ImportData(ByVal body As String) As XElement
+        Return XElement.Parse(body)
+    End Function
+
+    ''' <summary>
+    ''' Brings the records of a request into the connected company: each element whose tag is a
+    ''' master kind (as eHierarchy exports them) becomes a row of that kind's table, its child
+    ''' elements the columns; other elements (wrappers) are looked into.
+    ''' </summary>
+    Private Class Environment
+        Implements IProcess
+
+        Public Sub Process(ByVal request As XElement) Implements IProcess.Process
+            For Each x As XElement In request.Elements()
+                If x.Name.LocalName <> "STATICVARIABLES" Then Import(x)
+            Next
+        End Sub
+
+        Private Sub Import(ByVal x As XElement)
+            Dim table As String = eHierarchy.TableOf(x.Name.LocalName)
+            If table Is Nothing Then
+                For Each child As XElement In x.Elements()
+                    Import(child)
+                Next
+                Return
+            End If
+            Dim values As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+            For Each c As XElement In x.Elements()
+                values(System.Xml.XmlConvert.DecodeName(c.Name.LocalName)) = c.Value
+            Next
+            CompanyConnect.insert(table, values)
+        End Sub
+    End Class
 #End Region
 
 End Class

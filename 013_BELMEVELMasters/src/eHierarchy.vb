@@ -13,104 +13,139 @@ Public Class eHierarchy
         m_company = company
     End Sub
 
+    ''' <summary>The table each master kind (its element tag) is kept in.</summary>
+    Private Shared ReadOnly Tables As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase) From {
+        {"BRAND", "tblBrand"},
+        {"MANUFACTURER", "tblManufacturer"},
+        {"WARRANTY", "tblWarranty"},
+        {"TENDER", "tblTender"},
+        {"UNIT", "tblUnitOfMeasurements"},
+        {"CURRENCY", "tblCurrency"},
+        {"COSTCATEGORY", "tblCostCategory"},
+        {"COSTCENTRE", "tblCostCentre"},
+        {"COSTCENTRECLASS", "tblCostCentreClass"},
+        {"GROUP", "tblAccountGroup"},
+        {"GODOWN", "tblGodown"},
+        {"PRICELEVEL", "tblPriceLevel"},
+        {"LEDGER", "tblAccount"},
+        {"STOCKCATEGORY", "tblStockCategory"},
+        {"STOCKGROUP", "tblStockGroup"},
+        {"EXCISETYPEOFDUTY", "tblExciseTypeOfDuty"},
+        {"STOCKITEM", "tblStockItem"},
+        {"ITEMATTRIBUTE", "tblItemAttribute"},
+        {"VOUCHERTYPE", "VoucherType"},
+        {"BUDGET", "tblBudget"},
+        {"SCENARIO", "tblScenario"},
+        {"STATE", "tblState"},
+        {"TAXCLASSIFICATION", "tblTaxClassification"},
+        {"SERVICECATEGORY", "tblServiceCategory"}}
+
+    ''' <summary>The table a master element (by its tag) goes to; Nothing for a tag that is no master kind.</summary>
+    Friend Shared Function TableOf(ByVal tag As String) As String
+        Dim t As String = Nothing
+        Tables.TryGetValue(tag, t)
+        Return t
+    End Function
+
     Public Function ExportAllBrand() As String
-        Return ExportAll("BRAND", "tblBrand")
+        Return ExportAll("BRAND")
     End Function
 
     Public Function ExportAllManufacturer() As String
-        Return ExportAll("MANUFACTURER", "tblManufacturer")
+        Return ExportAll("MANUFACTURER")
     End Function
 
     Public Function ExportAllWarranty() As String
-        Return ExportAll("WARRANTY", "tblWarranty")
+        Return ExportAll("WARRANTY")
     End Function
 
     Public Function ExportAllTender() As String
-        Return ExportAll("TENDER", "tblTender")
+        Return ExportAll("TENDER")
     End Function
 
     Public Function ExportAllUnitOfMeasure() As String
-        Return ExportAll("UNIT", "tblUnitOfMeasurements")
+        Return ExportAll("UNIT")
     End Function
 
     Public Function ExportAllCurrency() As String
-        Return ExportAll("CURRENCY", "tblCurrency")
+        Return ExportAll("CURRENCY")
     End Function
 
     Public Function ExportAllCostCategory() As String
-        Return ExportAll("COSTCATEGORY", "tblCostCategory")
+        Return ExportAll("COSTCATEGORY")
     End Function
 
     Public Function ExportAllCostCentre() As String
-        Return ExportAll("COSTCENTRE", "tblCostCentre")
+        Return ExportAll("COSTCENTRE")
     End Function
 
     Public Function ExportAllCostCentreClass() As String
-        Return ExportAll("COSTCENTRECLASS", "tblCostCentreClass")
+        Return ExportAll("COSTCENTRECLASS")
     End Function
 
     Public Function ExportAllGroup() As String
-        Return ExportAll("GROUP", "tblAccountGroup")
+        Return ExportAll("GROUP")
     End Function
 
     Public Function ExportAllGodown() As String
-        Return ExportAll("GODOWN", "tblGodown")
+        Return ExportAll("GODOWN")
     End Function
 
     Public Function ExportAllPriceLevel() As String
-        Return ExportAll("PRICELEVEL", "tblPriceLevel")
+        Return ExportAll("PRICELEVEL")
     End Function
 
     Public Function ExportAllLedger() As String
-        Return ExportAll("LEDGER", "tblAccount")
+        Return ExportAll("LEDGER")
     End Function
 
     Public Function ExportAllStockCategory() As String
-        Return ExportAll("STOCKCATEGORY", "tblStockCategory")
+        Return ExportAll("STOCKCATEGORY")
     End Function
 
     Public Function ExportAllStockGroup() As String
-        Return ExportAll("STOCKGROUP", "tblStockGroup")
+        Return ExportAll("STOCKGROUP")
     End Function
 
     Public Function ExportAllExciseTypeOfDuty() As String
-        Return ExportAll("EXCISETYPEOFDUTY", "tblExciseTypeOfDuty")
+        Return ExportAll("EXCISETYPEOFDUTY")
     End Function
 
     Public Function ExportAllStockItem() As String
-        Return ExportAll("STOCKITEM", "tblStockItem")
+        Return ExportAll("STOCKITEM")
     End Function
 
     Public Function ExportAllItemAttribute() As String
-        Return ExportAll("ITEMATTRIBUTE", "tblItemAttribute")
+        Return ExportAll("ITEMATTRIBUTE")
     End Function
 
     Public Function ExportAllVoucherType() As String
-        Return ExportAll("VOUCHERTYPE", "VoucherType")
+        Return ExportAll("VOUCHERTYPE")
     End Function
 
     Public Function ExportAllBudget() As String
-        Return ExportAll("BUDGET", "tblBudget")
+        Return ExportAll("BUDGET")
     End Function
 
     Public Function ExportAllScenario() As String
-        Return ExportAll("SCENARIO", "tblScenario")
+        Return ExportAll("SCENARIO")
     End Function
 
     Public Function ExportAllState() As String
-        Return ExportAll("STATE", "tblState")
+        Return ExportAll("STATE")
     End Function
 
     Public Function ExportAllTaxClassification() As String
-        Return ExportAll("TAXCLASSIFICATION", "tblTaxClassification")
+        Return ExportAll("TAXCLASSIFICATION")
     End Function
 
     Public Function ExportAllServiceCategory() As String
-        Return ExportAll("SERVICECATEGORY", "tblServiceCategory")
+        Return ExportAll("SERVICECATEGORY")
     End Function
 
     ''' <summary>Every row of the table as a tag element with its columns (empty values as empty elements).</summary>
-    Private Function ExportAll(ByVal tag As String, ByVal table As String) As String
+    Private Function ExportAll(ByVal tag As String) As String
+        Dim table As String = Tables(tag)
         Dim dt As DataTable = CompanyConnect.getDataTable("SELECT * FROM [" & table & "]")
         Dim sb As New System.Text.StringBuilder
         For Each row As DataRow In dt.Rows
