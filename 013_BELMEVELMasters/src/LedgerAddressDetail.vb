@@ -311,4 +311,90 @@ Public Class LedgerAddressDetail
         InternalSaveAs(ParentID, newName)
     End Sub
 
+#Region " Names the address screen uses "
+    Private Property NameAlias() As String Implements ILedgerAddressDetail.Name
+        Get
+            Return AddressName
+        End Get
+        Set(ByVal value As String)
+            AddressName = value
+        End Set
+    End Property
+
+    Private Property ContactAlias() As String Implements ILedgerAddressDetail.Contact
+        Get
+            Return ContactPerson
+        End Get
+        Set(ByVal value As String)
+            ContactPerson = value
+        End Set
+    End Property
+
+    Private Property CompanyNameAlias() As String Implements ILedgerAddressDetail.CompanyName
+        Get
+            Return Company
+        End Get
+        Set(ByVal value As String)
+            Company = value
+        End Set
+    End Property
+
+    Private Property PhoneAlias() As String Implements ILedgerAddressDetail.Phone
+        Get
+            Return BusinessPhone
+        End Get
+        Set(ByVal value As String)
+            BusinessPhone = value
+        End Set
+    End Property
+
+    Private Property Phone2Alias() As String Implements ILedgerAddressDetail.Phone2
+        Get
+            Return BusinessPhone2
+        End Get
+        Set(ByVal value As String)
+            BusinessPhone2 = value
+        End Set
+    End Property
+
+    Private Property MobileAlias() As String Implements ILedgerAddressDetail.Mobile
+        Get
+            Return MobileNo
+        End Get
+        Set(ByVal value As String)
+            MobileNo = value
+        End Set
+    End Property
+
+    Private Property PinAlias() As String Implements ILedgerAddressDetail.Pin
+        Get
+            Return PinCode
+        End Get
+        Set(ByVal value As String)
+            PinCode = value
+        End Set
+    End Property
+
+    Private Property BirthdateAlias() As Date Implements ILedgerAddressDetail.Birthdate
+        Get
+            Return Birthday
+        End Get
+        Set(ByVal value As Date)
+            Birthday = value
+        End Set
+    End Property
+
+    Public ReadOnly Property DetailId() As Integer Implements ILedgerAddressDetail.DetailId
+        Get
+            Return PrimaryKey
+        End Get
+    End Property
+
+    Public ReadOnly Property IsDirty() As Boolean Implements ILedgerAddressDetail.IsDirty
+        Get
+            Return Row IsNot Nothing AndAlso (Row.RowState = DataRowState.Added OrElse Row.RowState = DataRowState.Modified)
+        End Get
+    End Property
+#End Region
+
 End Class

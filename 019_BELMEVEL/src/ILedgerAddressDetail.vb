@@ -54,4 +54,17 @@ Public Interface ILedgerAddressDetail
 
     ReadOnly Property View() As ILedgerAddressDetailView
 
+    ''' <summary>The same fields under the names the address screen uses (Name is AddressName, Contact is ContactPerson, Pin is PinCode...).</summary>
+    Property Name() As String
+    Property Contact() As String
+    Property CompanyName() As String
+    Property Phone() As String
+    Property Phone2() As String
+    Property Mobile() As String
+    Property Pin() As String
+    Property Birthdate() As Date
+    ''' <summary>The detail's key (0 until it is saved).</summary>
+    ReadOnly Property DetailId() As Integer
+    ''' <summary>True when the detail has changes not saved yet.</summary>
+    ReadOnly Property IsDirty() As Boolean
 End Interface
