@@ -151,4 +151,32 @@ Public Class Manufacturer
 
 
 
+#Region " Key, alias and delete by key (manufacturer screen) "
+    ''' <summary>The manufacturer's key.</summary>
+    Public ReadOnly Property Code() As Integer Implements IManufacturer.Code
+        Get
+            Return PrimaryKey
+        End Get
+    End Property
+
+    Public Property AliasName() As String Implements IManufacturer.AliasName
+        Get
+            Return CStr(GetColumnValue("AliasName", ""))
+        End Get
+        Set(ByVal value As String)
+            SetColumnValue("AliasName", value)
+        End Set
+    End Property
+
+    ''' <summary>Deletes the manufacturer with this key from the company (nothing when there is none).</summary>
+    Public Sub DeleteByID(ByVal id As Integer) Implements IManufacturer.DeleteByID
+        Dim v As BaseView = CType(GetView(), BaseView)
+        Dim row As DataRow = v.GetDataRowByPrimaryKey(id)
+        If row Is Nothing Then Return
+        Dim entity As IBaseEntity = v.GetEntity(row)
+        row.Delete()
+        v.UpdateBaseView(entity)
+    End Sub
+#End Region
+
 End Class

@@ -21,6 +21,13 @@ Public Interface IExciseTypeOfDuty
     ''' Saves under a new name; the name is the only input.
     ''' </summary>
     Sub SaveAs(ByVal newName As String)
+    ''' <summary>The record's key.</summary>
+    ReadOnly Property Code() As Integer
+    Property AliasName() As String
+    ''' <summary>Deletes the record with this key.</summary>
+    Sub DeleteByID(ByVal id As Integer)
+    ''' <summary>The record's key (same as Code).</summary>
+    ReadOnly Property ID() As Integer
 End Interface
 
 ''' <summary>

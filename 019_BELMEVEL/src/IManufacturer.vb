@@ -19,6 +19,11 @@ Public Interface IManufacturer
 
 #End Region
 
+    ''' <summary>The record's key.</summary>
+    ReadOnly Property Code() As Integer
+    Property AliasName() As String
+    ''' <summary>Deletes the record with this key.</summary>
+    Sub DeleteByID(ByVal id As Integer)
 End Interface
 
 Public Interface IManufacturerView
