@@ -516,7 +516,7 @@ End Interface
 
             ' Single quotes are doubled for the filter expression. For example, O'Brien becomes
             ' 'O''Brien', so the name cannot end the string literal early.
-            newExists = Me.View.Table.Compute("COUNT(GroupGUID)", "GroupName = '" & Replace(newName, "'", "''") & "'")
+            newExists = Me.View.DataTable.Compute("COUNT(GroupGUID)", "GroupName = '" & Replace(newName, "'", "''") & "'")
             If Not newExists Is Nothing Then
                 If CType(newExists, Integer) > 0 Then
                     Throw New Exception("An Account group " & newName & " already exists.")
@@ -584,7 +584,7 @@ End Interface
             Dim xAssociatedLedger As XElement = New XElement(tagL4AssociatedLedger)
 
             Dim xEECCode As XElement = New XElement(tagEECCode)
-            xEECCode.Value = Guid.NewGuid.ToString
+            xEECCode.Value = System.Guid.NewGuid.ToString
 
             xAssociatedLedger.Add(xEECCode)
 

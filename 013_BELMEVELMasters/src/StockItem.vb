@@ -56,10 +56,10 @@ Imports TPPIAPI
     ''' </summary>
     Private Property AlterID() As Integer
         Get
-            Return MyBase.mAlterRecID
+            Return MyBase.AlterIDm
         End Get
         Set(ByVal Value As Integer)
-            MyBase.mAlterRecID = Value
+            MyBase.AlterIDm = Value
         End Set
     End Property
 
@@ -954,14 +954,14 @@ Imports TPPIAPI
 
     Public ReadOnly Property ItemImage() As Bitmap
         Get
-            ' This reads the row through View._row directly rather than GetColumnValue. Both
+            ' This reads the row through Row directly rather than GetColumnValue. Both
             ' DBNull and Nothing mean there is no image. Any other value must be a Byte array,
             ' or the CType below throws.
-            If View._row(myView.colItemImage) IsNot DBNull.Value AndAlso View._row(myView.colItemImage) IsNot Nothing Then
+            If Row(myView.colItemImage) IsNot DBNull.Value AndAlso Row(myView.colItemImage) IsNot Nothing Then
                 ' The stored bytes are decoded again on every read, because nothing is cached
                 ' in this class. Callers that show the image repeatedly should keep the
                 ' returned Bitmap rather than reading the property each time.
-                Dim imageOrphan As Image = ImageUtility.GetImageFromBinary(CType(View._row(myView.colItemImage), Byte()))
+                Dim imageOrphan As Image = ImageUtility.GetImageFromBinary(CType(Row(myView.colItemImage), Byte()))
                 ' Bytes that do not decode to an image give Nothing here, the same result as
                 ' an empty column.
                 If imageOrphan IsNot Nothing Then
@@ -1489,6 +1489,29 @@ Imports TPPIAPI
         MyBase.Dispose(disposing)
 
     End Sub
+#End Region
+
+#Region " Units and attachments the item screens read "
+    ''' <summary>The decimal places of the base unit (0 without one).</summary>
+    Public ReadOnly Property BaseUnitDecimalPlaces() As Integer Implements IStockItem.BaseUnitDecimalPlaces
+        Get
+            If BaseUnitOfMeasure Is Nothing Then Return 0
+            Return BaseUnitOfMeasure.DecimalPlaces
+        End Get
+    End Property
+
+    ''' <summary>True when the item has an additional unit of measure.</summary>
+    Public Function HasAdditionalUnit() As Boolean Implements IStockItem.HasAdditionalUnit
+        Return AdditionalUnitOfMeasure IsNot Nothing
+    End Function
+
+    Public Function GetAttachments() As IList Implements IStockItem.GetAttachments
+        Dim list As New AttachmentCollection
+        For i As Integer = 0 To Attachment.Count - 1
+            list.Add(CType(Attachment.GetEntity(i), Attachment))
+        Next
+        Return list
+    End Function
 #End Region
 
 End Class

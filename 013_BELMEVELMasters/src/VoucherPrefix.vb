@@ -141,7 +141,7 @@ Partial Public Class VoucherPrefixView : Inherits BaseChildView : Implements IVo
     Public Sub New()
         MyBase.New(Nothing, "VoucherPrefix", "PrefixID")
         ' With no owner there are no rows to load, so the view is marked as loaded at once.
-        IsDataLoaded = True
+        IsLoaded = True
     End Sub
 #End Region
 
@@ -176,4 +176,19 @@ Partial Public Class VoucherPrefixView : Inherits BaseChildView : Implements IVo
         Return SQLFactory.GetVoucherPrefix(ZERO_VALUE)
     End Function
 #End Region
+#Region " Column names "
+    Public ReadOnly Property Particulars() As String Implements IVoucherPrefixView.Particulars
+        Get
+            Return "Particulars"
+        End Get
+    End Property
+
+    Public ReadOnly Property RestartFrom() As String Implements IVoucherPrefixView.RestartFrom
+        Get
+            Return "RestartFrom"
+        End Get
+    End Property
+
+#End Region
+
 End Class
