@@ -9,6 +9,24 @@ Public Class BaseDialog2
     ''' </summary>
     Event Accept(ByVal sender As Object, ByRef e As System.ComponentModel.CancelEventArgs)
 
+    ''' <summary>
+    ''' Set while a grid's Tab and Escape keys are the dialog's own; eventCancel and SuppressEscape
+    ''' are set by a dialog that cancels its closing events and keeps Escape from closing it.
+    ''' </summary>
+    Public TAB As Boolean
+    Public eventCancel As Boolean
+    Public SuppressEscape As Boolean
+
+    Enum EnterKeyProcessingModes
+        [ON]
+        OFF
+    End Enum
+
+    ''' <summary>
+    ''' Whether Enter moves to the next control (stored).
+    ''' </summary>
+    Public Property EnterKeyProcessingMode As EnterKeyProcessingModes
+
     Enum DialogColorScheme
         Blue
         Yellow

@@ -89,6 +89,13 @@ Friend Class TotalsPanel1
     End Property
 
     ''' <summary>
+    ''' The three totals shown on the panel (billed quantity, actual quantity, amount).
+    ''' </summary>
+    Public Property Text1 As String
+    Public Property Text2 As String
+    Public Property Text3 As String
+
+    ''' <summary>
     ''' Returns "" until the first value is set. After that, a column never set returns Nothing,
     ''' because a Hashtable gives Nothing for a missing key.
     ''' </summary>

@@ -15,7 +15,11 @@ namespace Syncfusion.Windows.Forms.Grid
 
         internal GridModelRowColOperations(GridModel model, bool rows) { this.model = model; this.rows = rows; Resizeable = true; }
 
-        public int Count { get { return rows ? model.RowCount : model.ColCount; } }
+        public int Count
+        {
+            get { return rows ? model.RowCount : model.ColCount; }
+            set { if (rows) model.RowCount = value; else model.ColCount = value; }
+        }
         public int HeaderCount { get; set; }
         public int FrozenCount { get; set; }
         public int FrozenCols { get { return FrozenCount; } set { FrozenCount = value; } }
@@ -70,6 +74,8 @@ namespace Syncfusion.Windows.Forms.Grid
             }
         }
 
+        /// <summary>Appends one empty row (column) at the end.</summary>
+        public void Add() { Count = Count + 1; }
         /// <summary>Inserts one empty row (column) before 'at'.</summary>
         public void Insert(int at) { InsertRange(at, 1); }
         /// <summary>Removes count rows (columns) from 'at' on.</summary>

@@ -58,6 +58,8 @@ namespace Syncfusion.Windows.Forms.Grid
         public GridValueType TextType { get; set; }
         public GridRangeInfo Range { get; set; }
         public GridBorder Border { get; set; }
+        /// <summary>Typing into the cell replaces its text instead of inserting into it (stored).</summary>
+        public bool ReplaceExistingText { get; set; }
 
         public Color BackColor { get { return backColor; } set { backColor = value; IsEmpty = false; Changed(); } }
         /// <summary>Painted like BackColor.</summary>
@@ -121,6 +123,7 @@ namespace Syncfusion.Windows.Forms.Grid
         public static implicit operator GridStyleInfo(decimal value) { return new GridStyleInfo { cellValue = value, ValueOnly = true }; }
         public static implicit operator GridStyleInfo(int value) { return new GridStyleInfo { cellValue = value, ValueOnly = true }; }
         public static implicit operator GridStyleInfo(double value) { return new GridStyleInfo { cellValue = value, ValueOnly = true }; }
+        public static implicit operator GridStyleInfo(DBNull value) { return new GridStyleInfo { cellValue = value, ValueOnly = true }; }
         /// <summary>A cell read as its text.</summary>
         public static implicit operator string(GridStyleInfo style) { return style == null ? null : style.Text; }
     }
