@@ -93,6 +93,13 @@ Partial Public Class frmBudgetDetailsNew
 
 #Region "Get Details"
 
+    ''' <summary>
+    ''' The grid cell at colIndex, rowIndex as a number (0 when empty).
+    ''' </summary>
+    Private Function CDecimal(ByVal colIndex As Integer, ByVal rowIndex As Integer) As Decimal
+        Return grdBPD.GetDecimal(rowIndex, colIndex)
+    End Function
+
     Public Function GetDetails() As BudgetPeriod
         Dim BudgetResult As BudgetPeriod, iCnt As Integer
         ' Only these three types are handled. Any other BudgetType leaves BudgetResult as Nothing,

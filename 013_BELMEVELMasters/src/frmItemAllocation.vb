@@ -600,6 +600,61 @@ End Structure
         Return 1
     End Function
 
+    ''' <summary>
+    ''' The rows of dt whose column holds value, as a new table.
+    ''' </summary>
+    Private Function FilterTable(ByVal dt As DataTable, ByVal column As String, ByVal value As Object) As DataTable
+        Dim result As DataTable = dt.Clone()
+        For Each dr As DataRow In dt.Rows
+            If Convert.ToString(dr(column)) = Convert.ToString(value) Then result.ImportRow(dr)
+        Next
+        Return result
+    End Function
+
+    ''' <summary>
+    ''' A total as shown on the totals panel: digits grouped by commas, two decimals.
+    ''' </summary>
+    Private Function ToCommaSeparatedString(ByVal value As Object) As String
+        Return CDec(Val(Convert.ToString(value))).ToString("#,##0.00")
+    End Function
+
+    ''' <summary>
+    ''' The last grid row whose Extra (unit) cell holds a unit; 0 when none does.
+    ''' </summary>
+    Private Function LastUnitAddedGridRow(ByVal g As GridExtensions.DataEntryGrid) As Integer
+        For iRow As Integer = g.RowCount To 1 Step -1
+            If Convert.ToString(g.GetItemDataObject(iRow, ITEM_ECOL.Extra)) <> "" Then Return iRow
+        Next
+        Return 0
+    End Function
+
+    ''' <summary>
+    ''' Appends one empty row at the end of the grid.
+    ''' </summary>
+    Private Sub AppendGridrows()
+        grd.AddRows(1)
+    End Sub
+
+    ''' <summary>
+    ''' The expiry date cell of a row is editable only when the item keeps expiry dates and
+    ''' bEditable is set; otherwise it is locked and drawn as non-editable.
+    ''' </summary>
+    Private Sub StyleExpiryDateColumn(ByVal iRow As Integer, ByVal iCol As Integer, ByVal bEditable As Boolean)
+        StyleDateCell(iRow, iCol, bEditable AndAlso ExpiryDate)
+    End Sub
+
+    ''' <summary>
+    ''' As StyleExpiryDateColumn, for the manufacturing date (items that keep one).
+    ''' </summary>
+    Private Sub StyleManufacturingDateColumn(ByVal iRow As Integer, ByVal iCol As Integer, ByVal bEditable As Boolean)
+        StyleDateCell(iRow, iCol, bEditable AndAlso MfgDate)
+    End Sub
+
+    Private Sub StyleDateCell(ByVal iRow As Integer, ByVal iCol As Integer, ByVal bEditable As Boolean)
+        grd(iRow, iCol).ReadOnly = Not bEditable
+        grd(iRow, iCol).BackColor = IIf(bEditable, clrEditableCell, clrNoneditableCell)
+    End Sub
+
     Private Function GetUnitIDFromSymbol(ByVal symbol As String) As Integer
 
         Try
