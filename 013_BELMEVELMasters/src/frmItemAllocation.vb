@@ -285,7 +285,7 @@ End Structure
             StyleReadOnlyColumns(grd, False, ITEM_ECOL.Rate)
 
             StyleQuantityColumn(grd, False, False)
-            grd.CurrentCell = New GridCurrentCell(grd, 2, 1)
+            grd.CurrentCell.MoveTo(1, 2)
             grd.Enabled = True
         Catch ex As Exception
             log.Error(ex)
@@ -568,7 +568,7 @@ End Structure
                 ' Inserts an empty row at iRow and clears its cells before the column styles are
                 ' reapplied to the grid.
                 grd.InsertRow(iRow)
-                grd.Row(iRow).Cells.Clear()
+                grd.Rows(iRow).Cells.Clear()
                 FormatColumns(grd, True, True, True, False, False, True, ITEM_ECOL.Rate, ITEM_ECOL.Amount)
 
                 StyleColumns(grd, ITEM_ECOL.Extra, ITEM_ECOL.Rate, ITEM_ECOL.Per, ITEM_ECOL.Discount, ITEM_ECOL.Amount)
@@ -654,6 +654,27 @@ End Structure
         grd(iRow, iCol).ReadOnly = Not bEditable
         grd(iRow, iCol).BackColor = IIf(bEditable, clrEditableCell, clrNoneditableCell)
     End Sub
+
+    ''' <summary>
+    ''' Locks every data cell of the grid and draws it as non-editable; the styling that follows
+    ''' opens the cells a row may edit.
+    ''' </summary>
+    Private Sub GridReadOnly(ByVal g As GridExtensions.DataEntryGrid)
+        For iRow As Integer = 1 To g.RowCount
+            For iCol As Integer = 1 To g.ColCount
+                g(iRow, iCol).ReadOnly = True
+                g(iRow, iCol).BackColor = clrNoneditableCell
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The rate of one sale unit: the base rate times the unit's conversion factor, rounded to the
+    ''' unit's decimal places.
+    ''' </summary>
+    Private Function CalculateSaleUom(ByVal rate As Decimal, ByVal conversionFactor As Decimal, ByVal decimals As Integer) As Decimal
+        Return Math.Round(rate * conversionFactor, decimals)
+    End Function
 
     Private Function GetUnitIDFromSymbol(ByVal symbol As String) As Integer
 

@@ -150,7 +150,7 @@ Partial Friend Class frmScenario
 	Private Sub txt_Name_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles txt_Name.Validating
 		If Me.txt_Name.Text = "" Then
 			' Cancelling keeps focus in the name box until a name is entered.
-			ShowInGrid.ShowDialog("Enter Scenario Name", "IRIS", Me.txt_Name, imgInsertMode.Location)
+			ShowInGrid(Me.txt_Name, "Enter Scenario Name")
 			eventArgs.Cancel = True
 		End If
 	End Sub
@@ -185,7 +185,7 @@ Partial Friend Class frmScenario
 		' Leaving here, before the delete statements, keeps the stored mappings intact when
 		' either list fails the check.
 		If strMissingPVTypes_Include.Length > 0 Then
-			ShowInGrid.ShowDialog("Following Primary voucher type in Include list is not a Primary Voucher type" & Chr(10) & Chr(13) & strMissingPVTypes_Include, "IRIS", Me.lst_Include, imgInsertMode.Location)
+			ShowInGrid(Me.lst_Include, "Following Primary voucher type in Include list is not a Primary Voucher type" & Chr(10) & Chr(13) & strMissingPVTypes_Include)
 			Exit Sub
 		End If
 
@@ -202,7 +202,7 @@ Partial Friend Class frmScenario
 		Next
 
 		If strMissingPVTypes_Exclude.Length > 0 Then
-			ShowInGrid.ShowDialog("Following Primary voucher type in Exclude list is not a Primary Voucher type" & Chr(10) & Chr(13) & strMissingPVTypes_Exclude, "IRIS", Me.lst_Exclude, imgInsertMode.Location)
+			ShowInGrid(Me.lst_Exclude, "Following Primary voucher type in Exclude list is not a Primary Voucher type" & Chr(10) & Chr(13) & strMissingPVTypes_Exclude)
 			Exit Sub
 		End If
 
@@ -262,7 +262,7 @@ Partial Friend Class frmScenario
 		Next
 
 		If strMissingPVTypes_Include.Length > 0 Then
-			ShowInGrid.ShowDialog("Following Primary voucher type in Include list is not a Primary Voucher type" & Chr(10) & Chr(13) & strMissingPVTypes_Include, "IRIS", Me.lst_Include, imgInsertMode.Location)
+			ShowInGrid(Me.lst_Include, "Following Primary voucher type in Include list is not a Primary Voucher type" & Chr(10) & Chr(13) & strMissingPVTypes_Include)
 			Exit Function
 		End If
 
@@ -278,7 +278,7 @@ Partial Friend Class frmScenario
 		Next
 
 		If strMissingPVTypes_Exclude.Length > 0 Then
-			ShowInGrid.ShowDialog("Following Primary voucher type in Exclude list is not a Primary Voucher type" & Chr(10) & Chr(13) & strMissingPVTypes_Exclude, "IRIS", Me.lst_Exclude, imgInsertMode.Location)
+			ShowInGrid(Me.lst_Exclude, "Following Primary voucher type in Exclude list is not a Primary Voucher type" & Chr(10) & Chr(13) & strMissingPVTypes_Exclude)
 			Exit Function
 		End If
 
@@ -361,7 +361,7 @@ Partial Friend Class frmScenario
 		If Not scenario Is Nothing Then
 			' A scenario with ID -1 has never been saved, so it cannot be copied.
 			If scenario.ID = -1 Then
-				ShowInGrid.ShowDialog("Scenario information must be saved first", "IRIS", Me, New Point(Me.txt_Name.Left, Me.txt_Name.Bottom))
+				ShowInGrid(Me, "Scenario information must be saved first")
 			Else
 				Dim SaveForm As New frmSaveAs(scenario.Name)
 				If SaveForm.ShowDialog() = DialogResult.OK Then
