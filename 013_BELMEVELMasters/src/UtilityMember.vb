@@ -1,0 +1,13 @@
+''' <summary>
+''' Helpers the stock item screen calls on its lists.
+''' </summary>
+Public NotInheritable Class UtilityMember
+    ''' <summary>
+    ''' Keeps a list's selection on the item whose text is the one typed, searching from the item
+    ''' at startIndex; the selection stays when no item matches.
+    ''' </summary>
+    Public Shared Sub ComboBoxSelectionChanged(ByVal text As String, ByVal startIndex As Integer, ByVal cmb As ComboBox)
+        Dim i As Integer = cmb.FindStringExact(text, startIndex - 1)
+        If i >= 0 Then cmb.SelectedIndex = i
+    End Sub
+End Class
