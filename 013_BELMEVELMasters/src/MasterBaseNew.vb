@@ -268,6 +268,13 @@ Public Class MasterBaseNew
         If DataEntry IsNot Nothing Then DataEntry.SaveAs()
     End Sub
 
+    ''' <summary>
+    ''' Asks for the name of the copy Save As makes (the current name offered); "" when cancelled.
+    ''' </summary>
+    Protected Function GetNewName() As String
+        Return InputBox("Name of the copy", Text, txtName.Text)
+    End Function
+
     Private Sub _Close()
         Close()
     End Sub
