@@ -58,7 +58,7 @@ Public Class frmLCIndentInformation
     End Sub
     Private Sub FillCurrency()
         ' The list shows the currency code, and the selected value is iCurrencyId.
-        cmbCurrency.FillData(Build.getDataTable("SELECT distinct iCurrencyId,sCurrencyCode,sCurrencyName FROM tblCurrency"), "iCurrencyId", "sCurrencyCode", False, True, eFillType.FillByID)
+        cmbCurrency.FillData(GetDataTable("SELECT distinct iCurrencyId,sCurrencyCode,sCurrencyName FROM tblCurrency"), "iCurrencyId", "sCurrencyCode", False, True, eFillType.FillByID)
     End Sub
     Private Sub GridLoad()
         Dim sSQL As String
@@ -114,7 +114,7 @@ Public Class frmLCIndentInformation
                             & " ON Indent.iLCMasterId= IndentDetail.iLCMasterId)" _
                             & " INNER JOIN tblUnitOfMeasurements AS UOM ON IndentDetail.iUnitOfMeasureID = UOM.iUnitOfMeasureID " _
                             & " WHERE Indent.iLCMasterId =" & ViewLCMaster.ID
-                dtItem = Build.getDataTable(sSQL)
+                dtItem = GetDataTable(sSQL)
 
                 iMaxCount = dtItem.Rows.Count
 
@@ -128,7 +128,7 @@ Public Class frmLCIndentInformation
                 SetData()
             Else
                 ' WHERE 1=2 returns no rows. It only gives an empty table with the detail columns.
-                dtItem = Build.getDataTable("SELECT iLCMasterDetailId,iLCMasterId,iItemId,iUnitOfMeasureID,sItemDesc,dQty,dRate,dValue" _
+                dtItem = GetDataTable("SELECT iLCMasterDetailId,iLCMasterId,iItemId,iUnitOfMeasureID,sItemDesc,dQty,dRate,dValue" _
                                     & " FROM tblLCMasterDetail WHERE 1=2")
                 If grd.Rows.Count > 0 Then
                     grd.Item(ECol.Value, EROW.StartRow).Value = ""
@@ -186,7 +186,7 @@ Public Class frmLCIndentInformation
         Dim iLCMasterID As Integer = 0
         ' This is an empty table with the detail schema. It is filled with one row for each grid
         ' item row and handed over through ViewLCMaster.dtLCDt.
-        dtDetl = Build.getDataTable("SELECT iLCMasterDetailId,iLCMasterId,iItemId,iUnitOfMeasureID,sItemDesc,dQty,dRate,dValue" _
+        dtDetl = GetDataTable("SELECT iLCMasterDetailId,iLCMasterId,iItemId,iUnitOfMeasureID,sItemDesc,dQty,dRate,dValue" _
                                 & " FROM tblLCMasterDetail WHERE 1=2")
 
         iMaxCount = grd.Rows.Count - 1
