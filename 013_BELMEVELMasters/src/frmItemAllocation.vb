@@ -285,7 +285,7 @@ End Structure
             StyleReadOnlyColumns(grd, False, ITEM_ECOL.Rate)
 
             StyleQuantityColumn(grd, False, False)
-            grd.CurrentCell = New GridCurrentCell(grd, 2, 1)
+            grd.CurrentCell.MoveTo(1, 2)
             grd.Enabled = True
         Catch ex As Exception
             log.Error(ex)
@@ -568,7 +568,7 @@ End Structure
                 ' Inserts an empty row at iRow and clears its cells before the column styles are
                 ' reapplied to the grid.
                 grd.InsertRow(iRow)
-                grd.Row(iRow).Cells.Clear()
+                grd.Rows(iRow).Cells.Clear()
                 FormatColumns(grd, True, True, True, False, False, True, ITEM_ECOL.Rate, ITEM_ECOL.Amount)
 
                 StyleColumns(grd, ITEM_ECOL.Extra, ITEM_ECOL.Rate, ITEM_ECOL.Per, ITEM_ECOL.Discount, ITEM_ECOL.Amount)
@@ -598,6 +598,82 @@ End Structure
     Private Function SetConversionFactor(ByVal rowIndex As Integer, ByVal unit As Integer) As Decimal
 
         Return 1
+    End Function
+
+    ''' <summary>
+    ''' The rows of dt whose column holds value, as a new table.
+    ''' </summary>
+    Private Function FilterTable(ByVal dt As DataTable, ByVal column As String, ByVal value As Object) As DataTable
+        Dim result As DataTable = dt.Clone()
+        For Each dr As DataRow In dt.Rows
+            If Convert.ToString(dr(column)) = Convert.ToString(value) Then result.ImportRow(dr)
+        Next
+        Return result
+    End Function
+
+    ''' <summary>
+    ''' A total as shown on the totals panel: digits grouped by commas, two decimals.
+    ''' </summary>
+    Private Function ToCommaSeparatedString(ByVal value As Object) As String
+        Return CDec(Val(Convert.ToString(value))).ToString("#,##0.00")
+    End Function
+
+    ''' <summary>
+    ''' The last grid row whose Extra (unit) cell holds a unit; 0 when none does.
+    ''' </summary>
+    Private Function LastUnitAddedGridRow(ByVal g As GridExtensions.DataEntryGrid) As Integer
+        For iRow As Integer = g.RowCount To 1 Step -1
+            If Convert.ToString(g.GetItemDataObject(iRow, ITEM_ECOL.Extra)) <> "" Then Return iRow
+        Next
+        Return 0
+    End Function
+
+    ''' <summary>
+    ''' Appends one empty row at the end of the grid.
+    ''' </summary>
+    Private Sub AppendGridrows()
+        grd.AddRows(1)
+    End Sub
+
+    ''' <summary>
+    ''' The expiry date cell of a row is editable only when the item keeps expiry dates and
+    ''' bEditable is set; otherwise it is locked and drawn as non-editable.
+    ''' </summary>
+    Private Sub StyleExpiryDateColumn(ByVal iRow As Integer, ByVal iCol As Integer, ByVal bEditable As Boolean)
+        StyleDateCell(iRow, iCol, bEditable AndAlso ExpiryDate)
+    End Sub
+
+    ''' <summary>
+    ''' As StyleExpiryDateColumn, for the manufacturing date (items that keep one).
+    ''' </summary>
+    Private Sub StyleManufacturingDateColumn(ByVal iRow As Integer, ByVal iCol As Integer, ByVal bEditable As Boolean)
+        StyleDateCell(iRow, iCol, bEditable AndAlso MfgDate)
+    End Sub
+
+    Private Sub StyleDateCell(ByVal iRow As Integer, ByVal iCol As Integer, ByVal bEditable As Boolean)
+        grd(iRow, iCol).ReadOnly = Not bEditable
+        grd(iRow, iCol).BackColor = IIf(bEditable, clrEditableCell, clrNoneditableCell)
+    End Sub
+
+    ''' <summary>
+    ''' Locks every data cell of the grid and draws it as non-editable; the styling that follows
+    ''' opens the cells a row may edit.
+    ''' </summary>
+    Private Sub GridReadOnly(ByVal g As GridExtensions.DataEntryGrid)
+        For iRow As Integer = 1 To g.RowCount
+            For iCol As Integer = 1 To g.ColCount
+                g(iRow, iCol).ReadOnly = True
+                g(iRow, iCol).BackColor = clrNoneditableCell
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The rate of one sale unit: the base rate times the unit's conversion factor, rounded to the
+    ''' unit's decimal places.
+    ''' </summary>
+    Private Function CalculateSaleUom(ByVal rate As Decimal, ByVal conversionFactor As Decimal, ByVal decimals As Integer) As Decimal
+        Return Math.Round(rate * conversionFactor, decimals)
     End Function
 
     Private Function GetUnitIDFromSymbol(ByVal symbol As String) As Integer
