@@ -247,9 +247,25 @@ Friend Class WindowFactory
     ''' </summary>
     ''' <remarks></remarks>
     Private Shared Sub CloseWindows()
+        For Each f As Form In UI.MDIMain.DefInstance.MdiChildren
+            If Not TypeOf f Is UI.frmHomePage Then f.Close()
+        Next
     End Sub
 
+    ''' <summary>
+    ''' Asks with the backup dialog, then backs the company database up into the backup
+    ''' location. True when a backup was written.
+    ''' </summary>
     Friend Shared Function ShowBackupWindow() As Boolean
+        Using dlg As New UI.DlgBackup
+            If dlg.ShowDialog() <> DialogResult.OK Then Return False
+        End Using
+        CloseWindows()
+        Using helper As New SQLExpressHelper, cn As New System.Data.SqlClient.SqlConnection(SqlClientConnectionString(GetDatabase()))
+            helper.Connect(cn)
+            helper.Backup(GetDatabase(), gocustompreferences.AutoBackupLocation)
+        End Using
+        Return True
     End Function
 
     Friend Shared Sub ShowTaskBasedHomePage()

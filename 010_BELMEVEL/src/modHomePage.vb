@@ -4,6 +4,7 @@ Imports BELMEVEL.SmartList
 Public Module HomePageModule
 
     Friend Function GetHomePageViewNames() As String()
+        Return New String() {"Default", "Basic", "Accounts"}
     End Function
 
 End Module

@@ -10,17 +10,26 @@ Namespace UI
         Implements IWindowID
 
 #Region "Constructor"
+        ''' <summary>The page the browser shows: the company's period, recent vouchers and tasks.</summary>
+        Private pageHtml As New System.Text.StringBuilder
+
         Public Sub New()
+            InitializeComponent()
         End Sub
 
 #End Region
 
 #Region "HomePage events"
 
-        Public Sub frmHomePage_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Public Sub frmHomePage_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+            LoadForm()
         End Sub
 
         Friend Sub LoadForm()
+            cboView.Items.Clear()
+            cboView.Items.AddRange(GetHomePageViewNames())
+            ShowCommonTasksForNewCompany()
+            RefreshHomePageViewData()
         End Sub
 
         ''' <summary>
@@ -60,6 +69,7 @@ Namespace UI
         End Sub
 
         Private Sub RefreshHomePageView(Optional ByVal documentLoading As Boolean = False)
+            LoadWebpage()
         End Sub
 
         ''' <summary>
@@ -114,12 +124,20 @@ Namespace UI
         Private Sub lnkTaskView_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
         End Sub
 
-        Private Sub lnkRefresh_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        Private Sub lnkRefresh_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkRefresh.LinkClicked
+            RefreshHomePageViewData()
         End Sub
 
 #Region "HomePage Common Tasks"
 
-        Private Sub xpCommonTasks_ItemClick(ByVal sender As System.Object, ByVal item As Dashboard.Windows.Forms.TaskItem)
+        Private Sub xpCommonTasks_ItemClick(ByVal sender As System.Object, ByVal item As Dashboard.Windows.Forms.TaskItem) Handles xpCommonTasks.ItemClick
+            Select Case CStr(item.Tag)
+                Case "Backup"
+                    WindowFactory.ShowBackupWindow()
+                Case "Calendar"
+                    Dim f As New frmCalendar With {.MdiParent = Me.MdiParent}
+                    f.Show()
+            End Select
         End Sub
 
 #End Region
@@ -135,6 +153,7 @@ Namespace UI
 
         ''Load the webpage
         Private Sub LoadWebpage()
+            wb.DocumentText = "<html><body style='font-family:Tahoma;font-size:9pt'>" & pageHtml.ToString() & "</body></html>"
         End Sub
 
         Public Sub RefreshListOfCompanies()
@@ -149,6 +168,14 @@ Namespace UI
         End Sub
 
         Public Sub RecentVouchersList()
+            Dim rs As New ADODB.Recordset
+            rs.Open("SELECT TOP 10 VoucherDate, VoucherNumber, EntityType, PartyName, Amount FROM Vouchers WHERE IsCancelled = 0 ORDER BY VoucherDate DESC, VouchersID DESC", GetDestinationProvider() & GetDatabase())
+            If rs.EOF Then
+                FillEmptyRecentVouchersList()
+            Else
+                FillRecentVouchersList(rs)
+            End If
+            rs.Close()
         End Sub
 
         ''' <summary>
@@ -159,6 +186,8 @@ Namespace UI
         End Function
 
         Private Sub FillEmptyRecentVouchersList()
+            pageHtml.Append("<h3>Recent Vouchers</h3><p>No vouchers have been entered yet.</p>")
+            lblLastEntry.Text = ""
         End Sub
 
 #End Region
@@ -167,9 +196,23 @@ Namespace UI
         ''' An empty recordset has both BOF and EOF True, so test EOF before reading fields.
         ''' </summary>
         Private Sub FillRecentVouchersList(ByVal rs As ADODB.Recordset)
+            Dim enc = Function(v As Object) System.Net.WebUtility.HtmlEncode(If(IsDBNull(v), "", CStr(v)))
+            pageHtml.Append("<h3>Recent Vouchers</h3><table><tr><th>Date</th><th>Voucher</th><th>No.</th><th>Party</th><th>Amount</th></tr>")
+            lblLastEntry.Text = "Last Entry: " & CStr(rs.Fields("EntityType").Value) & " " & CStr(rs.Fields("VoucherNumber").Value)
+            Do While Not rs.EOF
+                pageHtml.Append("<tr><td>" & Format(rs.Fields("VoucherDate").Value, "dd-MMM-yyyy") & "</td><td>" & enc(rs.Fields("EntityType").Value) & "</td><td>" & enc(rs.Fields("VoucherNumber").Value) &
+                                "</td><td>" & enc(rs.Fields("PartyName").Value) & "</td><td align='right'>" & Format(rs.Fields("Amount").Value, "0.00") & "</td></tr>")
+                rs.MoveNext()
+            Loop
+            pageHtml.Append("</table>")
         End Sub
 
         Friend Sub RefreshHomePageViewData()
+            pageHtml.Length = 0
+            Dim period As DataTable = New DBHelper().GetDataTable("tblAccountingPeriods")
+            If period.Rows.Count > 0 Then lblPeriod.Text = CStr(period.Rows(0)("FiscalPeriod"))
+            RecentVouchersList()
+            LoadWebpage()
         End Sub
 
 #Region "Cash Flow"
@@ -230,6 +273,9 @@ Namespace UI
 #Region "ShowCommonTasks"
 
         Private Sub ShowCommonTasksForNewCompany()
+            xpCommonTasks.TaskItems.Clear()
+            xpCommonTasks.TaskItems.Add(New Dashboard.Windows.Forms.TaskItem("Backup company data", "Backup", True, True, "Back up the company's data"))
+            xpCommonTasks.TaskItems.Add(New Dashboard.Windows.Forms.TaskItem("Calendar", "Calendar", True, True, "Appointments and reminders"))
         End Sub
 
 #End Region
@@ -244,7 +290,7 @@ Namespace UI
 
 #Region "IWindow"
         Public Function GetWindowID() As String Implements IWindowID.GetWindowID
-            Return Nothing
+            Return "HOMEPAGE"
         End Function
 #End Region
 
