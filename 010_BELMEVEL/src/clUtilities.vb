@@ -230,6 +230,7 @@ Friend Class WindowFactory
     ''' </summary>
     ''' <remarks></remarks>
     Friend Shared Sub ShowAboutBox()
+        MessageBox.Show(CCaptionTPlusPlus & vbCrLf & "Version " & Application.ProductVersion, "About " & CCaptionTPlusPlus, MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
     Friend Shared Sub ShowTransferClosingBalancesWizard()

@@ -601,6 +601,7 @@ eh:
     End Sub
 
     Private Sub mnuAbout_Click(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiAbout.ItemClick
+        WindowFactory.ShowAboutBox()
     End Sub
 
     Private Sub mnuPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -744,9 +745,18 @@ eh:
     Private Sub bbiCompactRepair_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
     End Sub
     Private Sub bbiChangeRegistration_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiChangeRegistration.ItemClick
+        BELMEVEL.Valnerex.Licensing.LicensingDialogs.ShowRegistration(True)
     End Sub
 
     Private Sub bbiActivate_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiActivate.ItemClick
+        BELMEVEL.Valnerex.Licensing.LicensingDialogs.ShowExtendedRegistration(New BELMEVEL.Valnerex.Licensing.LicenseParam)
+    End Sub
+
+    ''' <summary>Licence Backup and Licence Restore share the licence backup copies dialog.</summary>
+    Private Sub bbiLicenseBackup_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiLicenseBackup.ItemClick, bbiLicenseRestore.ItemClick
+        Using dlg As New BELMEVEL.Valnerex.Licensing.dlgLicenseBackup
+            dlg.ShowDialog()
+        End Using
     End Sub
 
     Private Sub bbiModifyCompanyKey_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiModifyCompanyKey.ItemClick
@@ -775,6 +785,9 @@ eh:
     End Sub
 
     Private Sub bbiOfflineSync_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiOfflineSync.ItemClick
+        Using f As New BELMEVEL.DataSync.frmSyncLocalData
+            f.ShowDialog(Me)
+        End Using
     End Sub
     Private Sub bbiPrintLablePrinting_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiPrintLablePrinting.ItemClick
     End Sub
@@ -892,6 +905,8 @@ eh:
         BarSubItem6.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bsiOpenInMultipleWindows, False), L(BarMdiChildrenListItem1, True)})
         bsiHelp.LinksPersistInfo.Clear()
         bsiHelp.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiHelpContents, False), L(bbiContactUs, True), L(bbiCheckForUpdates, False), L(bbiDetectAndRepair, False), L(bbiAbout, True)})
+        bsiDataSync.LinksPersistInfo.Clear()
+        bsiDataSync.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiOfflineSync, False)})
         bsiLicensing.LinksPersistInfo.Clear()
         bsiLicensing.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiChangeRegistration, False), L(bbiActivate, False), L(bbiLicenseBackup, False), L(bbiLicenseRestore, False), L(bbiModifyCompanyKey, False)})
     End Sub
