@@ -127,6 +127,7 @@ Partial Public Class MDIMain
     ''' </remarks>
     Private Sub LoadCustomizations()
         AddHandler bbiMyTplusplus.ItemClick, AddressOf GotoMyTplusplus
+        AddHandler MoneyToolbar.ButtonClick, AddressOf MoneyToolBar_ButtonClick
         With CType(Me.BarManager1.Images, ImageList).Images
             .Add(Resources.LoadIcon("NetworkInternetSmall.ico"))
             .Add(Resources.LoadIcon("Mnu_Downarrow.ico"))
