@@ -1,0 +1,124 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Data.SqlClient
+Imports BELMEVEL
+Imports BELMEVEL.UI
+
+''' <summary>
+''' Starts the database stand-in on its own port with a fresh data folder, creates the company
+''' database HomeCo from the program's schema script (Database/Company.sql) with two vouchers
+''' and an accounting period, and makes it the session's company.
+''' </summary>
+Public Class CompanyDatabaseFixture
+    Implements IDisposable
+
+    Public Const Port As Integer = 14519
+    Public ReadOnly DataFolder As String = Path.Combine(Path.GetTempPath(), "program-tests-sql-" & Guid.NewGuid().ToString("N"))
+
+    Public Sub New()
+        Dim root As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        While Not File.Exists(Path.Combine(root.FullName, "stubs", "SqlServer", "start.sh"))
+            root = root.Parent
+        End While
+        Dim psi As New ProcessStartInfo("bash", """" & Path.Combine(root.FullName, "stubs", "SqlServer", "start.sh") & """ " & Port & " """ & DataFolder & """") With {.UseShellExecute = False}
+        Using p As Process = Process.Start(psi)
+            p.WaitForExit()
+        End Using
+        Environment.SetEnvironmentVariable("TPP_SQL_SERVER", "127.0.0.1," & Port)
+        Dim cs As String = "Data Source=127.0.0.1," & Port & ";User ID=sa;Password=;Initial Catalog="
+        Using cn As New SqlConnection(cs & "master")
+            cn.Open()
+            Call New SqlCommand("CREATE DATABASE HomeCo", cn).ExecuteNonQuery()
+        End Using
+        Using cn As New SqlConnection(cs & "HomeCo")
+            cn.Open()
+            Dim script As String = File.ReadAllText(Path.Combine(root.FullName, "010_BELMEVEL", "src", "Database", "Company.sql"))
+            For Each batch As String In Text.RegularExpressions.Regex.Split(script, "^\s*GO\s*$", Text.RegularExpressions.RegexOptions.Multiline Or Text.RegularExpressions.RegexOptions.IgnoreCase)
+                If batch.Trim.Length > 0 Then Call New SqlCommand(batch, cn).ExecuteNonQuery()
+            Next
+            Call New SqlCommand("INSERT INTO tblAccountingPeriods (FiscalPeriodID, FiscalPeriod) VALUES (1, '2026-2027')", cn).ExecuteNonQuery()
+            Call New SqlCommand("INSERT INTO Vouchers (EntityType, VoucherNumber, VoucherDate, PartyName, Amount) VALUES ('Sales', 'S-101', '2026-12-10', 'Ravi Stores', 1250)", cn).ExecuteNonQuery()
+            Call New SqlCommand("INSERT INTO Vouchers (EntityType, VoucherNumber, VoucherDate, PartyName, Amount, IsCancelled) VALUES ('Sales', 'S-102', '2026-12-11', 'Void Co', 10, 1)", cn).ExecuteNonQuery()
+            Call New SqlCommand("INSERT INTO Vouchers (EntityType, VoucherNumber, VoucherDate, PartyName, Amount) VALUES ('Payment', 'P-7', '2026-12-12', 'Power Co', 480.5)", cn).ExecuteNonQuery()
+        End Using
+        gCompany.Database = "HomeCo"
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Dim pidFile As String = Path.Combine(DataFolder, "SqlServer.pid")
+        If File.Exists(pidFile) Then
+            Try
+                Process.GetProcessById(CInt(File.ReadAllText(pidFile).Trim())).Kill()
+            Catch ex As ArgumentException
+            End Try
+        End If
+    End Sub
+End Class
+
+<CollectionDefinition("Company")>
+Public Class CompanyCollection
+    Implements ICollectionFixture(Of CompanyDatabaseFixture)
+End Class
+
+''' <summary>The screens the main window opens on the open company.</summary>
+<Collection("Company")>
+Public Class CompanyScreensTests
+    Private ReadOnly db As CompanyDatabaseFixture
+
+    Public Sub New(ByVal fixture As CompanyDatabaseFixture)
+        db = fixture
+    End Sub
+
+    Private Shared Function Field(ByVal o As Object, ByVal name As String) As Object
+        Dim flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public
+        Dim p As PropertyInfo = o.GetType().GetProperty(name, flags)
+        If p IsNot Nothing Then Return p.GetValue(o)
+        Return o.GetType().GetField(name, flags).GetValue(o)
+    End Function
+
+    ''' <summary>Runs action, answering the first modal dialog that opens with answer.</summary>
+    Private Shared Function WithDialog(ByVal answer As Action(Of Form), ByVal action As Action) As String
+        Dim seen As String = Nothing
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
+                               If f Is Nothing Then Return
+                               t.Stop()
+                               seen = f.GetType().FullName
+                               answer(f)
+                           End Sub
+        t.Start()
+        action()
+        t.Stop()
+        Return seen
+    End Function
+
+    <Fact>
+    Public Sub HomePageListsTheCompanysRecentVouchersNewestFirst()
+        Dim t As Type = GetType(MDIMain).Assembly.GetType("BELMEVEL.UI.frmHomePage")
+        Using home As Form = CType(Activator.CreateInstance(t), Form)
+            home.Show()
+            Application.DoEvents()
+
+            Dim page As String = Field(home, "pageHtml").ToString()
+            Assert.True(page.IndexOf("P-7") < page.IndexOf("S-101") AndAlso page.IndexOf("P-7") > 0, page)
+            Assert.Contains("Ravi Stores", page)
+            Assert.DoesNotContain("Void Co", page)
+            Assert.Equal("Last Entry: Payment P-7", CType(Field(home, "lblLastEntry"), Label).Text)
+            Assert.Equal("2026-2027", CType(Field(home, "lblPeriod"), Label).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BackupWritesABackupFileOfTheOpenCompany()
+        gocustompreferences.AutoBackupLocation = Path.Combine(db.DataFolder, "backups")
+        Dim factory As Type = GetType(MDIMain).Assembly.GetType("BELMEVEL.WindowFactory")
+        Dim result As Object = Nothing
+        Dim seen As String = WithDialog(Sub(f) CType(Field(f, "ButtonBackup"), Control).GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Field(f, "ButtonBackup"), New Object() {EventArgs.Empty}),
+                                        Sub() result = factory.GetMethod("ShowBackupWindow", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, Nothing))
+
+        Assert.Equal("BELMEVEL.UI.DlgBackup", seen)
+        Assert.True(CBool(result))
+        Assert.NotEmpty(Directory.GetFiles(gocustompreferences.AutoBackupLocation, "HomeCo*"))
+    End Sub
+End Class
