@@ -97,6 +97,7 @@ Partial Class frmHomePage
         Me.pnlLeftBar.Name = "pnlLeftBar"
         Me.xpCommonTasks.Caption = "Common Tasks"
         Me.xpCommonTasks.Dock = System.Windows.Forms.DockStyle.Top
+        Me.xpCommonTasks.Height = 110
         Me.xpCommonTasks.Name = "xpCommonTasks"
         '
         'lblWait
