@@ -90,6 +90,7 @@ Public Class CompanyScreensTests
         t.Start()
         action()
         t.Stop()
+        t.Dispose()
         Return seen
     End Function
 
@@ -120,5 +121,34 @@ Public Class CompanyScreensTests
         Assert.Equal("BELMEVEL.UI.DlgBackup", seen)
         Assert.True(CBool(result))
         Assert.NotEmpty(Directory.GetFiles(gocustompreferences.AutoBackupLocation, "HomeCo*"))
+    End Sub
+
+    Private Shared Function MenuEntry(ByVal main As Form, ByVal ParamArray path() As String) As ToolStripMenuItem
+        Dim items As ToolStripItemCollection = main.Controls.OfType(Of DevExpress.XtraBars.BarDockControl)().SelectMany(Function(d) d.Controls.OfType(Of MenuStrip)()).First().Items
+        Dim entry As ToolStripMenuItem = Nothing
+        For Each text As String In path
+            entry = items.OfType(Of ToolStripMenuItem)().First(Function(i) i.Text = text)
+            items = entry.DropDownItems
+        Next
+        Return entry
+    End Function
+
+    <Fact>
+    Public Sub HomeOnTheToolbarOpensTheHomePageAndToolsMenusOpenDataSyncAndLicensing()
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            main.Show()
+            Application.DoEvents()
+            CType(main.Controls.Find("MoneyToolbar", True).First(), ToolStrip).Items("Home").PerformClick()
+            Assert.Contains(main.MdiChildren, Function(f) f.GetType().Name = "frmHomePage")
+
+            Dim close As Action(Of Form) = Sub(f) f.Close()
+            Assert.Equal("BELMEVEL.DataSync.frmSyncLocalData", WithDialog(close, Sub() MenuEntry(main, "&Tools", "Data Sync", "&Offline Sync").PerformClick()))
+            Assert.Equal("BELMEVEL.Valnerex.Licensing.dlgRegistration", WithDialog(close, Sub() MenuEntry(main, "&Tools", "&Licensing", "&Change Registration").PerformClick()))
+            Assert.Equal("BELMEVEL.Valnerex.Licensing.dlgLicenseBackup", WithDialog(close, Sub() MenuEntry(main, "&Tools", "&Licensing", "Licence &Restore").PerformClick()))
+        Finally
+            main.Hide()
+            main.Dispose()
+        End Try
     End Sub
 End Class
