@@ -4,6 +4,9 @@ Imports System.Data.SqlClient
 Imports BELMEVEL
 Imports BELMEVEL.UI
 
+' The screens share the main window and the message loop: the test classes run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Starts the database stand-in on its own port with a fresh data folder, creates the company
 ''' database HomeCo from the program's schema script (Database/Company.sql) with two vouchers
@@ -12,7 +15,7 @@ Imports BELMEVEL.UI
 Public Class CompanyDatabaseFixture
     Implements IDisposable
 
-    Public Const Port As Integer = 14519
+    Public ReadOnly Port As Integer = FreePort()
     Public ReadOnly DataFolder As String = Path.Combine(Path.GetTempPath(), "program-tests-sql-" & Guid.NewGuid().ToString("N"))
 
     Public Sub New()
@@ -44,6 +47,14 @@ Public Class CompanyDatabaseFixture
         gCompany.Database = "HomeCo"
     End Sub
 
+    Private Shared Function FreePort() As Integer
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start()
+        Dim port As Integer = CType(l.LocalEndpoint, Net.IPEndPoint).Port
+        l.Stop()
+        Return port
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Dim pidFile As String = Path.Combine(DataFolder, "SqlServer.pid")
         If File.Exists(pidFile) Then
@@ -52,6 +63,10 @@ Public Class CompanyDatabaseFixture
             Catch ex As ArgumentException
             End Try
         End If
+        Try
+            Directory.Delete(DataFolder, True)
+        Catch ex As IOException
+        End Try
     End Sub
 End Class
 
