@@ -17,15 +17,15 @@ Imports BELMEVEL.Interface.Common
 
 #Region "Constructors"
     Public Sub New(ByVal bLoadAllData As Boolean)
-        MyBase.New(TABLE_BUDGET, TABLE_BUDGET_ALIAS, SP_FETCH_BUDGETS)
+        MyBase.New(TABLE_BUDGET, TABLE_BUDGET_ALIAS, bLoadAllData)
     End Sub
 
     Public Sub New()
-        MyBase.New(TABLE_BUDGET, TABLE_BUDGET_ALIAS, SP_FETCH_BUDGETS)
+        MyBase.New(TABLE_BUDGET, TABLE_BUDGET_ALIAS)
     End Sub
 
     Public Sub New(ByVal sFilter As String)
-        MyBase.New(TABLE_BUDGET, TABLE_BUDGET_ALIAS, SP_FETCH_BUDGETS)
+        MyBase.New(TABLE_BUDGET, TABLE_BUDGET_ALIAS, sFilter)
 
     End Sub
 
@@ -47,7 +47,7 @@ Imports BELMEVEL.Interface.Common
     Public Overrides Function GetByPrimaryKey(ByVal id As Integer) As Common.IBaseEntity
         Dim _budget As IBudget
         For Each _budget In Me
-            If _budget.BudgetID = id Then
+            If _budget.PrimaryKey = id Then
                 Return _budget
             End If
         Next
