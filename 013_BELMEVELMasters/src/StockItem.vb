@@ -30,6 +30,19 @@ Imports TPPIAPI
         MyBase.New(Nothing)
     End Sub
 
+    ''' <summary>The stock item with this ID, from a fresh stock item view.</summary>
+    Public Shared Function GetStockItem(ByVal id As Integer) As StockItem
+        Return CType(New StockItemView().GetByPrimaryKey(id), StockItem)
+    End Function
+
+    ''' <summary>The stock item with this name, from a fresh stock item view; Nothing when none has it.</summary>
+    Public Shared Function GetStockItem(ByVal name As String) As StockItem
+        For Each item As StockItem In New StockItemView()
+            If item.Name = name Then Return item
+        Next
+        Return Nothing
+    End Function
+
     ''' <summary>
     ''' The base view is cast to IStockItemView. A view of any other type makes CType throw, and
     ''' a view of Nothing gives Nothing.

@@ -10,4 +10,16 @@ Public NotInheritable Class UtilityMember
         Dim i As Integer = cmb.FindStringExact(text, startIndex - 1)
         If i >= 0 Then cmb.SelectedIndex = i
     End Sub
+
+    ''' <summary>
+    ''' Number conversions.
+    ''' </summary>
+    Public NotInheritable Class NumberSet
+        ''' <summary>
+        ''' The number as a Double, the type a Decimal is built from without ambiguity.
+        ''' </summary>
+        Public Shared Function ToSystemDecimal(ByVal value As Decimal) As Double
+            Return CDbl(value)
+        End Function
+    End Class
 End Class
