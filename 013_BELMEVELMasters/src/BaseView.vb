@@ -264,7 +264,7 @@ Public MustInherit Class BaseView
             CType(entity, BaseEntity).MarkAsLoaded()
 
             ' Now Add entity to child List
-            Me.ChildList.Add(entity)
+            Me.Add(entity)
             CType(entity, BaseEntity).SetView(Me)
         End If
 
@@ -308,6 +308,16 @@ Public MustInherit Class BaseView
     End Function 'GetEntity
 
 
+    ''' <summary>True when an entity of this view already wraps the row.</summary>
+    Protected Function Exists(ByVal dr As Data.DataRow) As Boolean
+        Return LookupInChildList(dr) IsNot Nothing
+    End Function
+
+    ''' <summary>Keeps the entity in this view (once).</summary>
+    Protected Sub Add(ByVal entity As IBaseEntity)
+        If Not ChildList.Contains(entity) Then ChildList.Add(entity)
+    End Sub
+
     Private Function LookupInChildList(ByVal dr As Data.DataRow) As IBaseEntity
 
         For Each entity As BaseEntity In ChildList
@@ -341,7 +351,6 @@ Public MustInherit Class BaseView
 
     Protected Friend Sub ClearChildList() Implements IBaseView.ClearChildList
         If m_dataTable IsNot Nothing Then m_dataTable.Clear()
-        ClearChildList()
         m_childList.Clear()
 
     End Sub 'ClearChildList
