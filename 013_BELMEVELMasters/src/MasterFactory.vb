@@ -31,7 +31,7 @@ Public Class MasterFactory
 
 
     Private Sub AccessDenied()
-        Tally.WindowView.ShowHomeModule("frmProcessing")
+        WindowView.ShowHomeModule("frmProcessing")
         MessageWindow.ShowDialog(174)
     End Sub
 
@@ -48,14 +48,14 @@ Public Class MasterFactory
             End If
         End If
 
-        Tally.WindowView.ShowHomeModule(sWID)
-        Dim f As IHome = Tally.WindowView.GetHomeModule()
+        WindowView.ShowHomeModule(sWID)
+        Dim f As IHome = WindowView.GetHomeModule()
 
     End Sub
 
     Private Sub FormSettings(ByVal f As System.Windows.Forms.Form, ByVal mdi As System.Windows.Forms.Form)
 
-        AddHandler f.Closed, AddressOf Tally.WindowView.UpdateHomeModule
+        AddHandler f.Closed, AddressOf WindowView.UpdateHomeModule
         f.MdiParent = mdi
         f.Show()
 

@@ -26,4 +26,14 @@ Public Module WindowView
         Return HomeModule
     End Function
 
+    ''' <summary>Opens the screen whose window ID is sWID through the home module (none handed in: nothing).</summary>
+    Public Sub ShowHomeModule(ByVal sWID As String)
+        If HomeModule IsNot Nothing Then CType(HomeModule, IHome).ShowHomeModule(sWID)
+    End Sub
+
+    ''' <summary>Closed handler of the screens: the home module refreshes its home page.</summary>
+    Public Sub UpdateHomeModule(ByVal sender As Object, ByVal e As EventArgs)
+        If HomeModule IsNot Nothing Then CType(HomeModule, IHome).UpdateHomeModule()
+    End Sub
+
 End Module
