@@ -72,6 +72,26 @@ End Property
 
         End Set
     End Property
+
+    ''' <summary>The record's key as text (names the screen's link for it).</summary>
+    Public ReadOnly Property Id() As String
+        Get
+            Return PrimaryKey.ToString()
+        End Get
+    End Property
+
+    Private m_content As Byte()
+    ''' <summary>The file's bytes as PopulateContent last read them.</summary>
+    Public ReadOnly Property Content() As Byte()
+        Get
+            Return m_content
+        End Get
+    End Property
+
+    ''' <summary>Reads the file's bytes into Content.</summary>
+    Public Sub PopulateContent()
+        m_content = Data
+    End Sub
 #End Region
 
 #Region "Public Methods"

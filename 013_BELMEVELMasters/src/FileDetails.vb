@@ -6,4 +6,5 @@ Public Structure FileDetails
     Public FileName As String
     Public Extension As String
     Public IsDisplayImage As Boolean
+    Public FileSize As Long
 End Structure

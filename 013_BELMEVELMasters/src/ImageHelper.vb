@@ -67,6 +67,24 @@ Public Class ImageHelper
         End Try
     End Function
 
+    ''' <summary>
+    ''' Runs an update whose one ADO "?" marker takes the bytes (an image or file column) on the
+    ''' company database.
+    ''' </summary>
+    Public Shared Sub InsertInImageTable(ByVal query As String, ByVal bytes() As Byte)
+        Dim cn As New ADODB.Connection
+        cn.Open(GetDestinationProvider() & CompanyDatabaseName(GetDatabase()))
+        Try
+            Dim cmd As New ADODB.Command
+            cmd.ActiveConnection = cn
+            cmd.CommandText = query
+            cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adLongVarBinary, ADODB.ParameterDirectionEnum.adParamInput, bytes.Length, bytes))
+            cmd.Execute()
+        Finally
+            cn.Close()
+        End Try
+    End Sub
+
     Public Shared Function OpenImageFile() As FileDetails
         Return OLEObjectHelper.OpenFile()
     End Function

@@ -15,7 +15,7 @@ Public Class OLEObjectHelper
         Dim strQuery As String
         Try
             strQuery = "UPDATE FileMaster SET objReference = ? WHERE RemoteID = '" & Replace(RemoteID, "'", "''") & "'"
-            Call Tally.InsertInImageTable(strQuery, file.FileBytes)
+            Call ImageHelper.InsertInImageTable(strQuery, file.Data)
 
             Return True
         Catch ex As Exception
@@ -62,7 +62,7 @@ Public Class OLEObjectHelper
             oFile.FileName = fi.Name
             oFile.Extension = fi.Extension
             oFile.FileSize = fi.Length
-            oFile.FileBytes = System.IO.File.ReadAllBytes(FileName)
+            oFile.Data = System.IO.File.ReadAllBytes(FileName)
         End If
 
         Return oFile
