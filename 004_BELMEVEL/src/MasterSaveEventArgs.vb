@@ -7,6 +7,16 @@ Public Class MasterSaveEventArgs
     Public WindowID As String
     Public Mode As eSaveModeType
     Public ID As Integer
+    ''' <summary>The master saved, the list it is shown under, the value that list had, and the new name.</summary>
+    Public MasterName As String
+    Public UnderView As String
+    Public ChangeAgent As String
+    Public NewValue As String
+    ''' <summary>Set when the save was cancelled; the after-save steps then do nothing.</summary>
+    Public Cancel As Boolean
+
+    Public Sub New()
+    End Sub
 
     Public Sub New(ByVal sWindowID As String, ByVal eMode As eSaveModeType)
         WindowID = sWindowID
