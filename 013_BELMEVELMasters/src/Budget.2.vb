@@ -151,6 +151,11 @@ End Class
 	Public Property HasStockItem() As Boolean Implements IBudgetPeriod.HasStockItem
 	Public Property StartingFrom() As Date Implements IBudgetPeriod.StartingFrom
 
+	''' <summary>The budget the period belongs to (0 for a new budget), as the budget details screen keeps it.</summary>
+	Public Budget_ID As Integer
+	''' <summary>The period's amounts as the budget details screen edits them.</summary>
+	Public ReadOnly Values As New BudgetPeriodValues
+
 	Public ReadOnly Property BudgetID() As Integer Implements IBudgetPeriod.BudgetID
 		Get
 			' This reads the parent key from the column named by the view's OwnerEntityFieldName.
