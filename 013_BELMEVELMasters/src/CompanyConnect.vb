@@ -44,6 +44,18 @@ Public NotInheritable Class CompanyConnect
             End Using
         End Using
     End Function
+    ''' <summary>Runs the statement with the values as its parameters @p0, @p1, ... (Nothing as NULL).</summary>
+    Public Shared Function execute(ByVal sql As String, ByVal ParamArray values() As Object) As Integer
+        Using cn As New SqlClient.SqlConnection(SqlClientConnectionString(Database()))
+            cn.Open()
+            Using cmd As New SqlClient.SqlCommand(sql, cn)
+                For i As Integer = 0 To values.Length - 1
+                    cmd.Parameters.AddWithValue("@p" & i, If(values(i), DBNull.Value))
+                Next
+                Return cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Function
     ''' <summary>Adds a row to the table: the values by column name (case ignored); columns the table lacks, and its identity columns, are left out.</summary>
     Public Shared Sub insert(ByVal table As String, ByVal values As IDictionary(Of String, String))
         Using cn As New SqlClient.SqlConnection(SqlClientConnectionString(Database()))

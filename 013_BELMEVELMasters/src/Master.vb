@@ -442,19 +442,24 @@ Public Class UDFHelper
     Private Sub insertUDFDetails()
         Dim Obj As IUDF = CType(mUDF, IUDF)
 
-        CompanyConnect.execute(CType(Obj.ToInsert(), InsertQuery))
+        CompanyConnect.insert("S_MST_UDF", New Dictionary(Of String, String) From {
+            {"MT_TABLE", Obj.TableName}, {"MT_FIELD", Obj.FieldName}, {"MT_CAPTION", Obj.Caption},
+            {"MT_FIELDSIZE", CStr(Obj.FieldSize)}, {"MT_FIELDDATATYPE", CStr(CInt(Obj.FieldDataType))},
+            {"MT_DESCRIPTION", Obj.Description}, {"MT_DEFAULTVALUE", Obj.DefaultValue},
+            {"MT_VALUELIST", Obj.ValueList}, {"MT_VALIDATESTRING", Obj.ValidationString}})
     End Sub
 
     Private Sub ModifyUDFDetails()
         Dim Obj As IUDF = CType(mUDF, IUDF)
 
-        CompanyConnect.execute(CType(Obj.ToUpdate(), UpdateQuery))
+        CompanyConnect.execute("UPDATE S_MST_UDF SET MT_CAPTION = @p0, MT_FIELDSIZE = @p1, MT_FIELDDATATYPE = @p2, MT_DESCRIPTION = @p3, MT_DEFAULTVALUE = @p4, MT_VALUELIST = @p5, MT_VALIDATESTRING = @p6 WHERE MT_PRIMARYID = @p7",
+            Obj.Caption, Obj.FieldSize, CInt(Obj.FieldDataType), Obj.Description, Obj.DefaultValue, Obj.ValueList, Obj.ValidationString, Obj.PrimaryKey)
     End Sub
 
     Private Sub DeleteUDFDetails()
         Dim Obj As IUDF = CType(mUDF, IUDF)
 
-        CompanyConnect.execute(CType(Obj.ToDelete, DeleteQuery))
+        CompanyConnect.execute("DELETE FROM S_MST_UDF WHERE MT_PRIMARYID = @p0", Obj.PrimaryKey)
     End Sub
 
 #End Region
