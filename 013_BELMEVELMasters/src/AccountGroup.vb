@@ -844,6 +844,9 @@ End Class
     Inherits BaseMasterView
     Implements IAccountGroupView
 
+    ''' <summary>The template group GetXML serializes.</summary>
+    Private m_objEntity As AccountGroup
+
     Public Sub New(ByVal bLoadAllData As Boolean)
         MyBase.New(Nothing, Nothing)
         ' The template entity created here is the one GetXML serializes.

@@ -308,6 +308,13 @@ Public MustInherit Class BaseView
     End Function 'GetEntity
 
 
+    ''' <summary>The thread the view is used on, for the exception log.</summary>
+    Protected ReadOnly Property ThreadId() As Integer
+        Get
+            Return Threading.Thread.CurrentThread.ManagedThreadId
+        End Get
+    End Property
+
     ''' <summary>True when an entity of this view already wraps the row.</summary>
     Protected Function Exists(ByVal dr As Data.DataRow) As Boolean
         Return LookupInChildList(dr) IsNot Nothing
