@@ -163,7 +163,7 @@ Public Class ConversionCurrencyParser2
 #Region " GetData "
     Private Function GetData(ByVal MyMatch As Match) As Boolean
 
-        Dim mGroup As Group
+        Dim mGroup As System.Text.RegularExpressions.Group
         Dim mCapture As Capture
 
         sForeignAmountStr = "0"
