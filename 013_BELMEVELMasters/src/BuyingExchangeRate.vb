@@ -122,7 +122,7 @@ Imports UtilityLibrary.Utility
 #Region "Protected Functions"
 
     Protected Overrides Function GetView() As IBaseView
-        Return Me.MyView
+        Return m_view
 
     End Function
 
@@ -145,7 +145,7 @@ Imports UtilityLibrary.Utility
 #End Region
 
         ' GetXML
-        ParentXML = GetBaseXML()
+        ParentXML = MyBase.GetXML()
 
 
         ' Return what we've done 

@@ -189,7 +189,7 @@ Imports UtilityLibrary.Utility
     End Sub
 
     Protected Overrides Function GetView() As IBaseView
-        Return MyView
+        Return m_view
     End Function
 
     ''' <summary>
@@ -199,7 +199,7 @@ Imports UtilityLibrary.Utility
     Private Function InternalSave() As Boolean
 
         ' See if we're an insert or update
-        If ChangeType = eChangeType.Add Then
+        If IsNew Then
             ' Seed the AlterID
             AlterID = 1
         Else
@@ -230,7 +230,7 @@ Imports UtilityLibrary.Utility
         HasPermissionToSave()
 
         ' GetXML
-        XML = GetBaseXML()
+        XML = MyBase.GetXML()
         XML &= [Alias].GetXML()
 
         ' Return what we've done 

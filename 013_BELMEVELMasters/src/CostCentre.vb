@@ -160,7 +160,7 @@ Imports UtilityLibrary.Utility
 #Region "Protected Functions"
 
     Protected Overrides Function GetView() As IBaseView
-        Return MyView
+        Return m_view
     End Function
 
 #End Region
@@ -273,7 +273,7 @@ Imports UtilityLibrary.Utility
     Private Function InternalSave() As Boolean
 
         ' See if we're an insert or update
-        If ChangeType = eChangeType.Add Then
+        If IsNew Then
             ' Seed the AlterID
             AlterID = 1
         Else
@@ -309,7 +309,7 @@ Imports UtilityLibrary.Utility
         HasPermissionToSave()
 
         ' GetXML
-        XML = GetBaseXML()
+        XML = MyBase.GetXML()
         XML &= [Alias].GetXML()
 
         ' Return what we've done 
