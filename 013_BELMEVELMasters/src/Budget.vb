@@ -71,7 +71,7 @@
             ' Keeps the parent object and its stored ID in step. Value must not be Nothing,
             ' because its ID is read at once and Nothing raises NullReferenceException.
             m_ParentBudget = Value
-            m_iParentBudget = m_ParentBudget.ID
+            m_iParentBudget = m_ParentBudget.PrimaryKey
         End Set
     End Property
 
@@ -148,7 +148,7 @@
     ''' </summary>
     Public Overrides Sub Delete()
         HasPermissionToDelete()
-        MyBase.InternalDelete(m_sTableName)
+        MyBase.Delete()
     End Sub
 
     ''' <summary>
@@ -163,7 +163,7 @@
     Public Sub SaveAs(ByVal newName As String) Implements IBudget.SaveAs
         ' The base SaveAs runs first. The new name is set before Save so that the stored record
         ' carries it.
-        MyBase.SaveAs()
+        MyBase.SaveAs(newName)
         Me.BudgetName = newName
         Me.Save()
     End Sub
