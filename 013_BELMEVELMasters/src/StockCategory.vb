@@ -394,7 +394,7 @@ Public Class StockCategoryView
     Public Function CreateStockCategory() As IStockCategory Implements IStockCategoryView.CreateStockCategory
         ' The base creates the child, and the cast assumes it is an IStockCategory, as
         ' GetEntityFromDataRow produces.
-        Return CType(MyBase.CreateNewChild(), IStockCategory)
+        Return CType(MyBase.BaseCreate(), IStockCategory)
     End Function
 
     ''' <summary>
@@ -403,7 +403,7 @@ Public Class StockCategoryView
     Public Overrides Function GetByPrimaryKey(ByVal id As Integer) As IBaseEntity Implements IStockCategoryView.GetByPrimaryKey
         ' CType passes Nothing through unchanged, so an unknown ID returns whatever the base
         ' returns for it.
-        Return CType(MyBase.GetByID(id), IStockCategory)
+        Return CType(MyBase.BaseGetByPrimaryKey(id), IStockCategory)
     End Function
 
 
