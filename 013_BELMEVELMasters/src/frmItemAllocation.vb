@@ -669,6 +669,147 @@ End Structure
     End Sub
 
     ''' <summary>
+    ''' The units of the item, one grid row each: grid row n shows dtUnits row n - 1.
+    ''' </summary>
+    Private ReadOnly Property UnitAllocationDataTable() As DataTable
+        Get
+            Return dtUnits
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Binds the grid to dt and shows one row per table row, its unit in the Extra column.
+    ''' </summary>
+    Private Sub grd_LoadData(ByVal g As GridExtensions.DataEntryGrid, ByVal dt As DataTable)
+        g.DataTable = dt
+        If dt Is Nothing Then Exit Sub
+        g.RowCount = dt.Rows.Count
+        For iRow As Integer = 1 To dt.Rows.Count
+            g(iRow, ITEM_ECOL.Extra).CellValue = dt.Rows(iRow - 1).Item("Units")
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Draws the given columns of every row as editable cells.
+    ''' </summary>
+    Private Sub StyleColumns(ByVal g As GridExtensions.DataEntryGrid, ByVal ParamArray cols() As Integer)
+        For iRow As Integer = 1 To g.RowCount
+            For Each iCol As Integer In cols
+                g(iRow, iCol).BackColor = clrEditableCell
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Gives the given columns the amount format (digits grouped, two decimals); the six flags
+    ''' change nothing else in this grid.
+    ''' </summary>
+    Private Sub FormatColumns(ByVal g As GridExtensions.DataEntryGrid, ByVal b1 As Boolean, ByVal b2 As Boolean, ByVal b3 As Boolean, ByVal b4 As Boolean, ByVal b5 As Boolean, ByVal b6 As Boolean, ByVal ParamArray cols() As Integer)
+        For Each iCol As Integer In cols
+            g.SetColumnFormat(iCol, "#,##0.00")
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Locks the given columns of every row, or opens them when bEditable is set.
+    ''' </summary>
+    Private Sub StyleReadOnlyColumns(ByVal g As GridExtensions.DataEntryGrid, ByVal bEditable As Boolean, ByVal ParamArray cols() As Integer)
+        For iRow As Integer = 1 To g.RowCount
+            For Each iCol As Integer In cols
+                g(iRow, iCol).ReadOnly = Not bEditable
+                g(iRow, iCol).BackColor = IIf(bEditable, clrEditableCell, clrNoneditableCell)
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The actual and billed quantity columns of every row: editable or locked.
+    ''' </summary>
+    Private Sub StyleQuantityColumn(ByVal g As GridExtensions.DataEntryGrid, ByVal bActualEditable As Boolean, ByVal bBilledEditable As Boolean)
+        StyleReadOnlyColumns(g, bActualEditable, ITEM_ECOL.ActualQty)
+        StyleReadOnlyColumns(g, bBilledEditable, ITEM_ECOL.BilledQty)
+    End Sub
+
+    ''' <summary>
+    ''' Escape: drops the edit of the current cell.
+    ''' </summary>
+    Private Sub RollBack()
+        grd.CurrentCell.CancelEdit()
+    End Sub
+
+    ''' <summary>
+    ''' Clears the cells of row iRow from column iCol on, back to blank editable cells.
+    ''' </summary>
+    Private Sub ClearRowCellStyles(ByVal g As GridExtensions.DataEntryGrid, ByVal iRow As Integer, ByVal iCol As Integer)
+        For c As Integer = iCol To g.ColCount
+            g(iRow, c).CellValue = Nothing
+            g(iRow, c).ReadOnly = False
+            g(iRow, c).BackColor = clrEditableCell
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The billed quantity of the row follows its actual quantity; the totals panel is refreshed.
+    ''' </summary>
+    Private Sub CalculateQuantity(ByVal iRow As Integer, ByVal bIsKeypress As Boolean)
+        grd(iRow, ITEM_ECOL.BilledQty).CellValue = grd(iRow, ITEM_ECOL.ActualQty).CellValue
+        TotalOnLabel(iRow, ITEM_ECOL.ActualQty)
+    End Sub
+
+    ''' <summary>
+    ''' Copies the value in column iCol of the first row into the rows below that leave it blank.
+    ''' </summary>
+    Private Sub CopyToOtherRowsAllocationAttribute(ByVal g As GridExtensions.DataEntryGrid, ByVal iCol As Integer)
+        For iRow As Integer = 2 To g.RowCount
+            If Convert.ToString(g(iRow, iCol).CellValue) = "" Then g(iRow, iCol).CellValue = g(1, iCol).CellValue
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' As CopyToOtherRowsAllocationAttribute, for the godown column.
+    ''' </summary>
+    Private Sub CopyToOtherRowsAllocationAttributeScheme(ByVal g As GridExtensions.DataEntryGrid, ByVal iCol As Integer)
+        CopyToOtherRowsAllocationAttribute(g, iCol)
+    End Sub
+
+    ''' <summary>
+    ''' The batch details of the item's rows: batch name, expiry and manufacturing date.
+    ''' </summary>
+    Private dtBatchDetails As DataTable
+
+    ''' <summary>
+    ''' Writes column columnName of the form's batch details into grid column iCol, row by row.
+    ''' </summary>
+    Private Sub ExistingBatchDetailsFillInGrid(ByVal frm As frmItemAllocation, ByVal g As GridExtensions.DataEntryGrid, ByVal columnName As String, ByVal iCol As Integer)
+        If frm.dtBatchDetails Is Nothing Then Exit Sub
+        For iRow As Integer = 1 To Math.Min(g.RowCount, frm.dtBatchDetails.Rows.Count)
+            g(iRow, iCol).CellValue = frm.dtBatchDetails.Rows(iRow - 1).Item(columnName)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Takes the batch details from the grid rows into the batch details table.
+    ''' </summary>
+    Private Sub FillBatchDetailsTable(ByVal g As GridExtensions.DataEntryGrid)
+        dtBatchDetails = New DataTable()
+        dtBatchDetails.Columns.Add("Batch Name")
+        dtBatchDetails.Columns.Add("Expiry Date")
+        dtBatchDetails.Columns.Add("Manufacturing Date")
+        For iRow As Integer = 1 To g.RowCount
+            dtBatchDetails.Rows.Add(g(iRow, 2).CellValue, g(iRow, 3).CellValue, g(iRow, 4).CellValue)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Puts the batch details table back into the grid rows.
+    ''' </summary>
+    Private Sub GetBatchDetailsTable(ByVal g As GridExtensions.DataEntryGrid)
+        ExistingBatchDetailsFillInGrid(Me, g, "Batch Name", 2)
+        ExistingBatchDetailsFillInGrid(Me, g, "Expiry Date", 3)
+        ExistingBatchDetailsFillInGrid(Me, g, "Manufacturing Date", 4)
+    End Sub
+
+    ''' <summary>
     ''' The rate of one sale unit: the base rate times the unit's conversion factor, rounded to the
     ''' unit's decimal places.
     ''' </summary>
