@@ -44,6 +44,22 @@ namespace GridExtensions.Tests
         }
 
         [Fact]
+        public void DistinctColumnRefusesAValueAnotherRowHolds()
+        {
+            DataEntryGrid grid = EntryGrid();
+            System.Windows.Forms.Form form = new System.Windows.Forms.Form();
+            form.Controls.Add(grid);
+            form.Show();
+            grid[1, 2].Text = "Box";
+            grid.Distinct(2, true);
+            Edit(grid, 3, 2, "Box");
+            Assert.Equal("", grid[3, 2].Text);
+            Edit(grid, 3, 2, "Bag");
+            Assert.Equal("Bag", grid[3, 2].Text);
+            form.Close();
+        }
+
+        [Fact]
         public void RemoveRowsIfEndOfListCutsRowsAfterAnotherEntry()
         {
             DataEntryGrid grid = new DataEntryGrid();

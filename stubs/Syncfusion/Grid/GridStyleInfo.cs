@@ -67,6 +67,8 @@ namespace Syncfusion.Windows.Forms.Grid
         public Color TextColor { get { return textColor; } set { textColor = value; Changed(); } }
         public Color ForeColor { get { return TextColor; } set { TextColor = value; } }
         public GridHorizontalAlignment HorizontalAlignment { get { return horizontalAlignment; } set { horizontalAlignment = value; Changed(); } }
+        /// <summary>The horizontal alignment under its other name.</summary>
+        public GridTextAlign TextAlign { get { return (GridTextAlign)HorizontalAlignment; } set { HorizontalAlignment = (GridHorizontalAlignment)value; } }
         public GridVerticalAlignment VerticalAlignment { get { return verticalAlignment; } set { verticalAlignment = value; Changed(); } }
 
         public GridFontInfo Font { get { return font ?? (font = new GridFontInfo(this)); } }
