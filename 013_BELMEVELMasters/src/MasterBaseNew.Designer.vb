@@ -31,6 +31,12 @@ Partial Class MasterBaseNew
     Protected WithEvents pnlOuterSub As System.Windows.Forms.Panel
     Protected WithEvents pnlMasterName As System.Windows.Forms.Panel
     Protected WithEvents txtName As System.Windows.Forms.TextBox
+    ''' <summary>
+    ''' The layout table a screen's designer may place its rows in, and the Save item of the
+    ''' screen's bar, which a screen disables while it cannot save.
+    ''' </summary>
+    Protected WithEvents TableLayoutPanel As System.Windows.Forms.TableLayoutPanel
+    Protected WithEvents bsiSave As DevExpress.XtraBars.BarSubItem
 #Region " Windows Form Designer generated code "
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -39,6 +45,8 @@ Partial Class MasterBaseNew
         Me.pnlOuterSub = New System.Windows.Forms.Panel
         Me.pnlMasterName = New System.Windows.Forms.Panel
         Me.txtName = New System.Windows.Forms.TextBox
+        Me.TableLayoutPanel = New System.Windows.Forms.TableLayoutPanel
+        Me.bsiSave = New DevExpress.XtraBars.BarSubItem
         Me.pnlMasterName.SuspendLayout()
         Me.SuspendLayout()
         '

@@ -37,6 +37,13 @@ Public Class MyTableLayoutPanel
     End Sub
 #Region " PRIVATE PROCEDURES "
     ''' <summary>
+    ''' Applies the stored visibility flags and repaints.
+    ''' </summary>
+    Private Sub threadSection()
+        ToggleInvisiblecontrols()
+        Invalidate()
+    End Sub
+    ''' <summary>
     ''' Dictionary.Add throws on a name that is already present. This needs unique control names and
     ''' a dictionary that has not been filled before.
     ''' </summary>

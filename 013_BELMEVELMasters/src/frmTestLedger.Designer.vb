@@ -321,7 +321,6 @@ Partial Class frmTestLedger
         Me.tbTCS.SuspendLayout()
         Me.pnlCommission.SuspendLayout()
         Me.pnlCreditLimit.SuspendLayout()
-        CType(Me.TableLayoutPanel, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'bsiSave
@@ -1188,7 +1187,6 @@ Partial Class frmTestLedger
         Me.pnlCommission.PerformLayout()
         Me.pnlCreditLimit.ResumeLayout(False)
         Me.pnlCreditLimit.PerformLayout()
-        CType(Me.TableLayoutPanel, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
     End Sub
