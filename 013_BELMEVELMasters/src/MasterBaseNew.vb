@@ -124,6 +124,27 @@ Public Class MasterBaseNew
         End Set
     End Property
 
+    ''' <summary>
+    ''' Whether the user may use the window with this ID, i.e. its security level lets it be
+    ''' displayed; with no company open everything is allowed.
+    ''' </summary>
+    Protected Function HasPermission(ByVal windowID As Integer) As Boolean
+        If Singleton.BELMEVELInstance Is Nothing OrElse Singleton.BELMEVELInstance.Company Is Nothing Then Return True
+        Dim info As ISecurityInfo = Singleton.BELMEVELInstance.Company.GetSecurity(CStr(windowID))
+        Return info Is Nothing OrElse info.AllowDisplay
+    End Function
+
+    ''' <summary>
+    ''' The screen only shows its master: nothing may be created, altered or deleted and the
+    ''' entry controls are locked.
+    ''' </summary>
+    Protected Sub MakeReadOnly()
+        AllowCreate = False
+        AllowAlter = False
+        AllowDelete = False
+        pnlOuterSub.Enabled = False
+    End Sub
+
     Public Property GroupID() As Integer
         Get
             Return iGroupID

@@ -395,7 +395,7 @@ Partial Friend Class frmDefaultLedgers
         Dim index As Integer = 0
 
         For index = g.Row + 1 To g.RowCount
-            If g.GetCellText(index, 6).ToDecimal Then
+            If Val(g.GetCellText(index, 6)) Then
             Else
                 Exit For
             End If
