@@ -1,7 +1,7 @@
 Imports System.ComponentModel
 Imports BELMEVEL.BizLogic
 ''' <summary>
-''' Entry form for a manufacturer: a name and a description, saved through BizLogic.Manufacturer.
+''' Entry form for a manufacturer: a name and a description, saved through Manufacturer.
 ''' </summary>
 Public Class frmManufacturer
     Inherits MasterBaseNew
@@ -35,7 +35,7 @@ Public Class frmManufacturer
     Private Sub frmManufacturer_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Cursor = Cursors.WaitCursor
         Try
-            manufacturer = New BizLogic.Manufacturer
+            manufacturer = New Manufacturer
             Cursor = Cursors.Default
         Catch
             Cursor = Cursors.Default
@@ -95,7 +95,7 @@ Public Class frmManufacturer
                 Throw New ApplicationException(ErrorHandler.CleanString(UI_REQUIREDTYPE))
             End If
             If manufacturer Is Nothing Then
-                manufacturer = New BizLogic.Manufacturer
+                manufacturer = New Manufacturer
             End If
             With manufacturer
                 .Name = txtManufacturer.Text
@@ -119,19 +119,19 @@ Public Class frmManufacturer
     End Function
 
     ''' <summary>
-    ''' Saves the fields as typed, with no blank checks, using Save(True) and newName as AliasName.
+    ''' Saves the fields as typed, with no blank checks, using Save and newName as AliasName.
     ''' </summary>
     Private Function InternalSaveAs(ByVal newName As String) As Boolean
         Cursor = Cursors.WaitCursor
         Try
             If manufacturer Is Nothing Then
-                manufacturer = New BizLogic.Manufacturer
+                manufacturer = New Manufacturer
             End If
             With manufacturer
                 .Name = txtManufacturer.Text
                 .Description = txtDescription.Text
                 .AliasName = newName
-                .Save(True)
+                .Save()
                 Me.Id = .Code
                 txtManufacturer.Focus()
             End With
@@ -169,7 +169,7 @@ Public Class frmManufacturer
         If answer = MsgBoxResult.Yes Then
             Try
                 If manufacturer Is Nothing Then
-                    manufacturer = New BizLogic.Manufacturer
+                    manufacturer = New Manufacturer
                 End If
                 With manufacturer
                     ' A failed CInt conversion is also caught and reported as UI_CANT_DEL.
