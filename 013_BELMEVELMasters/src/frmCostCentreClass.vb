@@ -74,13 +74,16 @@ Public Class frmCostCentreClass
         ' division. For a 500-pixel grid that gives 150, 125, 90 and 90. For 333 pixels it gives
         ' 99, 83, 59 and 59, because remainders are dropped. Together the visible columns fill 91%
         ' of the width.
-        grd.TableStyles.Add(New GridTableStyleInfo("Class Details", -1, False, "", _
-                                                  GetColumnInfo(AxisDirection.Col, 4, "ID", "ID", DataEntryColumnFormat.TextBox, 0, True, True, Char.MinValue, False, HorizontalAlignment.Left), _
-                                                  GetColumnInfo(AxisDirection.Col, 5, "ID", "ID", DataEntryColumnFormat.TextBox, 0, True, True, Char.MinValue, False, HorizontalAlignment.Left), _
-                                                  GetColumnInfo(AxisDirection.Col, 4, "Category", "Category", DataEntryColumnFormat.TextBox, grd.Width * 30 \ 100, True, True, Char.MinValue, False, HorizontalAlignment.Left), _
-                                                  GetColumnInfo(AxisDirection.Col, 4, "Cost Centre", "Cost Centre", DataEntryColumnFormat.TextBox, grd.Width * 25 \ 100, True, True, Char.MinValue, False, HorizontalAlignment.Left), _
-                                                  GetColumnInfo(AxisDirection.Col, 3, "Amount", "Amount", DataEntryColumnFormat.Numeric, grd.Width * 18 \ 100, True, True, Char.MinValue, False, HorizontalAlignment.Right), _
-                                                  GetColumnInfo(AxisDirection.Col, 3, "%", "%", DataEntryColumnFormat.Numeric, grd.Width * 18 \ 100, True, True, Char.MinValue, False, HorizontalAlignment.Right, True, 5, 2)))
+        Dim headers() As String = {"ID", "ID", "Category", "Cost Centre", "Amount", "%"}
+        Dim widths() As Integer = {0, 0, grd.Width * 30 \ 100, grd.Width * 25 \ 100, grd.Width * 18 \ 100, grd.Width * 18 \ 100}
+        grd.ColCount = ECOL.PercentageSign
+        For iCol As Integer = 0 To ECOL.PercentageSign
+            grd.SetColHeaderText(iCol, headers(iCol))
+            grd.SetColWidth(iCol, widths(iCol))
+        Next
+        grd.SetColumnAlignment(ECOL.CostCategory)
+        grd.SetColumnAlignment(ECOL.CostCentre)
+        grd.SetColumnFormat(ECOL.PercentageSign, "N2")
 
     End Sub
 
