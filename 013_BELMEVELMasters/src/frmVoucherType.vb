@@ -128,7 +128,7 @@ Public Class frmVoucherType
             .SetColumnWidth(EClassCOL.Name, .Width - 12)
             .SetValueColumn(EClassCOL.Name)
             dt = New DataTable
-            .AddColumn(dt, "ID", GetType(ID))
+            .AddColumn(dt, "ID", GetType(Integer))
             .AddColumn(dt, getMessage(EnumMsgID.msgInvoiceType), GetType(System.String))
         End With
         grdClass.AllowAddNew = True
