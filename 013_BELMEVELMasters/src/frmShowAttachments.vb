@@ -54,7 +54,7 @@ Public Class frmShowAttachments
             FillAttachments()
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message, gcAppTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -77,7 +77,7 @@ Public Class frmShowAttachments
     Private Sub FillLedgerAttachments()
         Dim currentAttachments As AttachmentCollection
         currentAttachments = TryCast(OwnerEntity, ILedger).GetAttachments()
-        For Each att As CoreEnterprise.Accounting.BusinessLogic.Attachment In currentAttachments
+        For Each att As Attachment In currentAttachments
             Dim lnk As New LinkLabel
             lnk.SuspendLayout()
             lnk.Text = att.FileName

@@ -52,7 +52,7 @@ Public Class frmShowLedgerAttachments
             FillAttachments()
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message, gcAppTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
