@@ -27,6 +27,15 @@ Public Class BaseDialog2
     ''' </summary>
     Public Property EnterKeyProcessingMode As EnterKeyProcessingModes
 
+    Enum NavigationStates
+        FullSearch
+    End Enum
+
+    ''' <summary>
+    ''' How the dialog's lists are searched while typing (stored).
+    ''' </summary>
+    Public Property NavigationState As NavigationStates
+
     Enum DialogColorScheme
         Blue
         Yellow
