@@ -72,6 +72,47 @@ End Sub
     Protected Friend Overridable Sub PostSaveSucceededProcess() Implements IBaseMasterEntity.PostSaveSucceededProcess
     End Sub
 
+    ''' <summary>
+    ''' Has the view carry out a command on the record's row: add and update write the row as it
+    ''' stands, a delete removes it from the table and the view.
+    ''' </summary>
+    Protected Sub ExecuteIDCommand(ByVal command As CommandOperation)
+        Dim deleting As Boolean = command = CommandOperation.DeleteByKey OrElse command = CommandOperation.RaiseDeleteEvent
+        If deleting AndAlso Row IsNot Nothing AndAlso Row.RowState <> DataRowState.Detached Then Row.Delete()
+        mView.UpdateBaseView(Me)
+        If deleting Then mView.ChildList.Remove(Me)
+        If command = CommandOperation.RaiseDeleteEvent Then FireAfterDelete(Me)
+    End Sub
+
+    ''' <summary>Takes the outcome of the last command: the stored record counts as unchanged.</summary>
+    Protected Sub GetResult()
+        EntityHasChanged = False
+    End Sub
+
+    ''' <summary>Sets the record's command state (LastCommand) back to its start.</summary>
+    Protected Sub ResetAllEnums()
+        LastCommand = CommandOperation.Add
+    End Sub
+
+    ''' <summary>True for a record whose row came from (or was stored through) its view's table.</summary>
+    Protected ReadOnly Property LoadedFromView() As Boolean
+        Get
+            Return Row IsNot Nothing AndAlso Row.RowState <> DataRowState.Detached
+        End Get
+    End Property
+
+    ''' <summary>Tells the record's listeners that it was saved, or deleted when deleting is True.</summary>
+    Protected Sub OnSaved(ByVal deleting As Boolean)
+        If deleting Then FireAfterDelete(Me) Else FireAfterSave(Me)
+    End Sub
+
+    ''' <summary>
+    ''' Stops an action the user may not take on masters by throwing; the company keeps no
+    ''' rights for master records, so every action is allowed.
+    ''' </summary>
+    Protected Sub CheckPermission(ByVal action As UserAction)
+    End Sub
+
     Public Overrides Function Equals(ByVal obj As Object) As Boolean Implements IBaseMasterEntity.Equals
         Return False
     End Function

@@ -121,11 +121,11 @@ Imports belmevel.Inventory
            ' by key. The permission check above runs first in both cases.
            If LoadedFromView Then
                BeginTransaction()
-               Me.View.ExecuteIDCommand(CommandOperation.RaiseDeleteEvent)
+               ExecuteIDCommand(CommandOperation.RaiseDeleteEvent)
                EndTransaction()
            Else
                BeginTransaction()
-               Me.View.ExecuteIDCommand(CommandOperation.DeleteByKey)
+               ExecuteIDCommand(CommandOperation.DeleteByKey)
                EndTransaction()
            End If
 	End Sub
@@ -168,9 +168,9 @@ Imports belmevel.Inventory
                ' New groups are always placed under the primary stock group, replacing any parent
                ' set before the first save, and take that group's ID as their RemoteID.
                ParentGroupID = Utils.toInteger(CONSTANTS.PRIMARY_STOCK_GROUP_ID)
-               MyBase.RemoteID = CStr(CONSTANTS.PRIMARY_STOCK_GROUP_ID)
+               SetColumnValue("RemoteID", CStr(CONSTANTS.PRIMARY_STOCK_GROUP_ID))
            End If
-           Me.View.ExecuteIDCommand(CType(LastCommand, CommandOperation))
+           ExecuteIDCommand(CType(LastCommand, CommandOperation))
            GetResult()
 
            ResetAllEnums()

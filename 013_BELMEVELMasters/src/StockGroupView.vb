@@ -15,7 +15,7 @@ Imports belmevel.BELMEVELDebug
 	''' Every constructor ends here, so all of them read the same table and aliases.
 	''' </summary>
 	Public Sub New(ByVal bLoadAllData As Boolean)
-		MyBase.New(TableNames.cTableName_StockGroup, TableNames.cTableAliases_StockGroup)
+		MyBase.New(TableNames.cTableName_StockGroup, "ID")
 	End Sub
 	Public Sub New()
 		Me.New(True)

@@ -93,7 +93,7 @@ Imports belmevel.BELMEVELDebug
 		HasPermissionToDelete()
            ' Deletes by key only, after the permission check has run.
            BeginTransaction()
-           Me.View.ExecuteIDCommand(CommandOperation.DeleteByKey)
+           ExecuteIDCommand(CommandOperation.DeleteByKey)
            EndTransaction()
 	End Sub
 
@@ -152,7 +152,7 @@ Imports belmevel.BELMEVELDebug
            Else
            LastCommand = CommandOperation.Add
            End If
-           Me.View.ExecuteIDCommand(CType(LastCommand, CommandOperation))
+           ExecuteIDCommand(CType(LastCommand, CommandOperation))
            GetResult()
 
            ResetAllEnums()

@@ -161,9 +161,9 @@ Imports belmevel.Accounting
                LastCommand = CommandOperation.Update
            Else
                LastCommand = CommandOperation.Add
-               MyBase.RemoteID = CStr(LocalID)
+               SetColumnValue("RemoteID", CStr(LocalID))
            End If
-           Me.View.ExecuteIDCommand(CType(LastCommand, CommandOperation))
+           ExecuteIDCommand(CType(LastCommand, CommandOperation))
            GetResult()
            ResetAllEnums()
            Return True
@@ -188,7 +188,7 @@ Imports belmevel.Accounting
        Public Overrides Sub Delete()
            HasPermissionToDelete()
            BeginTransaction()
-           Me.View.ExecuteIDCommand(CommandOperation.DeleteByKey)
+           ExecuteIDCommand(CommandOperation.DeleteByKey)
            EndTransaction()
        End Sub
 

@@ -12,7 +12,7 @@ Imports belmevel.BELMEVELDebug
 	Public Sub New(ByVal bLoadAllData As Boolean)
 		' Every constructor ends here, so all of them read the unit-of-measure table and
 		' aliases.
-		MyBase.New(TableNames.cTableName_UnitOfMeasure, TableNames.cTableAliases_UnitOfMeasure)
+		MyBase.New(TableNames.cTableName_UnitOfMeasure, "iUnitOfMeasureID")
 	End Sub
 	Public Sub New()
 		Me.New(True)
