@@ -58,6 +58,18 @@ Imports belmevel.Inventory
 		End Set
 	End Property
 
+	Private _isAddable As Boolean
+
+	''' <summary>The parent group's key (column ParentID, as the account group table names it).</summary>
+	Private Property ParentGroupID() As Integer
+		Get
+			Return CInt(GetColumnValue("ParentID", 0))
+		End Get
+		Set(ByVal Value As Integer)
+			SetColumnValue("ParentID", Value)
+		End Set
+	End Property
+
 	Public Overloads Property IsAddable() As Boolean Implements IStockGroup.IsAddable
 		Get
 			Return _isAddable
@@ -167,7 +179,7 @@ Imports belmevel.Inventory
                LastCommand = CommandOperation.Add
                ' New groups are always placed under the primary stock group, replacing any parent
                ' set before the first save, and take that group's ID as their RemoteID.
-               ParentGroupID = Utils.toInteger(CONSTANTS.PRIMARY_STOCK_GROUP_ID)
+               ParentGroupID = CONSTANTS.PRIMARY_STOCK_GROUP_ID
                SetColumnValue("RemoteID", CStr(CONSTANTS.PRIMARY_STOCK_GROUP_ID))
            End If
            ExecuteIDCommand(CType(LastCommand, CommandOperation))
@@ -192,13 +204,13 @@ Imports belmevel.Inventory
 
 #Region "ALIAS"
        Public Function CreateAliasRow() As IAliasStockGroup Implements IStockGroup.CreateAliasRow
-           Return [Alias].CreateAliasRow()
+           Return New AliasStockGroup(CType([Alias], AliasStockGroupView))
        End Function
        Public ReadOnly Property [Alias]() As IAliasStockGroupView Implements IStockGroup.[Alias]
            Get
                ' A new alias view is built on each read, keyed by LocalID as text; for example 42
                ' becomes "42".
-               Return New AliasStockGroupView(ALIAS_ENTITYTYPE_STRING, LocalID.ToString)
+               Return New AliasStockGroupView(Me)
            End Get
        End Property
 #End Region

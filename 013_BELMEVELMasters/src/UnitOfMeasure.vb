@@ -170,7 +170,7 @@ Imports belmevel.Accounting
        End Function
        Private Function IsDuplicateName(ByVal mName As String) As Boolean
            ' Returns True when no unit has this symbol and False when one is found.
-           Return (CType(Me.View.GetByString(CONSTANTS.cFLD_NAME, mName), UnitOfMeasure) Is Nothing)
+           Return mView.DataTable.Select(CONSTANTS.cFLD_NAME & " = '" & mName.Replace("'", "''") & "'").Length = 0
        End Function
        Public Overrides Function IsValid() As Boolean
            HasPermissionToSave()
