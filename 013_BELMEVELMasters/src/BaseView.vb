@@ -176,7 +176,9 @@ Public MustInherit Class BaseView
                 da.SelectCommand.Transaction = MasterTransaction.Transaction
                 Using cb As New SqlClient.SqlCommandBuilder(da)
                     cb.QuotePrefix = "[" : cb.QuoteSuffix = "]"
-                    da.InsertCommand = cb.GetInsertCommand()
+                    da.InsertCommand = CType(cb.GetInsertCommand().Clone(), SqlClient.SqlCommand)
+                    ' A new record reads its row back, so it takes the key the table gave it.
+                    If Not String.IsNullOrEmpty(PrimaryKeyFieldName) Then da.InsertCommand.CommandText &= "; SELECT * FROM [" & TableName & "] WHERE [" & PrimaryKeyFieldName & "] = SCOPE_IDENTITY()" : da.InsertCommand.UpdatedRowSource = UpdateRowSource.FirstReturnedRecord
                     da.UpdateCommand = cb.GetUpdateCommand()
                     da.DeleteCommand = cb.GetDeleteCommand()
                     For Each cmd As SqlClient.SqlCommand In New SqlClient.SqlCommand() {da.InsertCommand, da.UpdateCommand, da.DeleteCommand}

@@ -76,7 +76,7 @@ Partial Public Class VoucherPOSLedger : Inherits BaseChildEntity : Implements IV
     ''' </summary>
     ''' <remarks></remarks>
     Public Overrides Sub Save(ByVal Id As Integer)
-        ' InternalSave runs first and stores the key returned by SQLFactory in POSLedgerID. The
+        ' InternalSave runs first and stores the key returned by the view's write in POSLedgerID. The
         ' entity id is then reset to NO_ID_VALUE, and MyBase.Save receives POSLedgerID. One
         ' transaction covers both calls, and any exception goes to DBRollback.
         DBStart()
@@ -92,11 +92,14 @@ Partial Public Class VoucherPOSLedger : Inherits BaseChildEntity : Implements IV
     Public Overrides Function IsValid() As Boolean
         Return (InternalIsValid() AndAlso MyBase.IsValid)
     End Function
+    ''' <summary>The record's key as its last save returned it.</summary>
+    Private POSLedgerID As Integer
+
     Private Function InternalSave(ByVal OwnerID As Integer) As Boolean
         Dim cSQL As String
         ' An empty string means no key came back. POSLedgerID then keeps its old value and False
         ' is returned.
-        cSQL = SQLFactory.UpdateorAddVoucherPOSLedger(mData)
+        mView.UpdateBaseView(Me) : cSQL = If(PrimaryKey > 0, CStr(PrimaryKey), "")
         If cSQL <> "" Then
             POSLedgerID = cSQL
             Return True

@@ -54,7 +54,7 @@ Partial Public Class VoucherPrefix : Inherits BaseChildEntity : Implements IVouc
     ''' </summary>
     ''' <remarks></remarks>
     Public Overrides Sub Save(ByVal Id As Integer)
-        ' InternalSave must run before MyBase.Save. It writes the row through SQLFactory and sets
+        ' InternalSave must run before MyBase.Save. It writes the row through the view and sets
         ' PrefixID to the returned key, which the base save then receives. Both calls share one
         ' transaction, and any exception is passed to DBRollback.
         DBStart()
@@ -79,11 +79,14 @@ Partial Public Class VoucherPrefix : Inherits BaseChildEntity : Implements IVouc
 #End Region
 
 #Region "Private Member Functions"
+    ''' <summary>The record's key as its last save returned it.</summary>
+    Private PrefixID As Integer
+
     Private Function InternalSave(ByVal OwnerID As Integer) As Boolean
         Dim cSQL As String
-        ' SQLFactory returns the saved record's key as a string. An empty string means no key came
+        ' The view's write returns the saved record's key as a string. An empty string means no key came
         ' back, so PrefixID keeps its old value and False is returned.
-        cSQL = SQLFactory.UpdateorAddVoucherPrefix(mData)
+        mView.UpdateBaseView(Me) : cSQL = If(PrimaryKey > 0, CStr(PrimaryKey), "")
 
         If cSQL <> "" Then
             PrefixID = cSQL
@@ -173,7 +176,7 @@ Partial Public Class VoucherPrefixView : Inherits BaseChildView : Implements IVo
     End Function
 
     Protected Overrides Function GetViewQuery() As String
-        Return SQLFactory.GetVoucherPrefix(ZERO_VALUE)
+        Return MyBase.GetViewQuery()
     End Function
 #End Region
 #Region " Column names "

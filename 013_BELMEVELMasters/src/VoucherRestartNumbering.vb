@@ -57,7 +57,7 @@ Partial Public Class VoucherRestartNumbering : Inherits BaseChildEntity : Implem
     ''' </summary>
     ''' <remarks></remarks>
     Public Overrides Sub Save(ByVal Id As Integer)
-        ' InternalSave runs first so that RestartID holds the key returned by SQLFactory before
+        ' InternalSave runs first so that RestartID holds the key returned by the view's write before
         ' MyBase.Save receives it. One transaction covers both calls, and any exception goes to
         ' DBRollback.
         DBStart()
@@ -82,11 +82,14 @@ Partial Public Class VoucherRestartNumbering : Inherits BaseChildEntity : Implem
 #End Region
 
 #Region "Private Member Functions"
+    ''' <summary>The record's key as its last save returned it.</summary>
+    Private RestartID As Integer
+
     Private Function InternalSave(ByVal OwnerID As Integer) As Boolean
         Dim cSQL As String
         ' An empty string means no key came back. RestartID then keeps its old value and False is
         ' returned.
-        cSQL = SQLFactory.UpdateorAddVoucherRestartNumber(mData)
+        mView.UpdateBaseView(Me) : cSQL = If(PrimaryKey > 0, CStr(PrimaryKey), "")
         If cSQL <> "" Then
             RestartID = cSQL
             Return True
