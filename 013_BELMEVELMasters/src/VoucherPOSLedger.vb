@@ -27,9 +27,9 @@ Partial Public Class VoucherPOSLedger : Inherits BaseChildEntity : Implements IV
     Public Property Ledger() As ILedger Implements IVoucherPOSLedger.Ledger
         Get
             ' A ZERO_VALUE ledger id means no ledger is set, and the getter then returns Nothing.
-            ' Otherwise the ledger is looked up by id in the Masters ledgers.
+            ' Otherwise the ledger is looked up by id in the ledger table.
             If mData(colBaseMetaData, View.LedgerID) <> ZERO_VALUE Then
-                Return CType(m_MasterParent, Masters).Ledgers(mData(colBaseMetaData, View.LedgerID))
+                Return CType(New LedgerView().GetByPrimaryKey(mData(colBaseMetaData, View.LedgerID)), ILedger)
             End If
         End Get
         Set(ByVal value As ILedger)
