@@ -152,6 +152,20 @@ End Sub
     ''' which the record then stands for.
     ''' </summary>
     Public Overridable Sub SaveAs(ByVal newName As String)
+        CreateOldPrimaryKey()
+        Name = newName
+        Save()
+    End Sub
+
+    ''' <summary>The key of the record a copy was made from (SaveAs).</summary>
+    Protected Property OldPrimaryKey() As Integer
+
+    ''' <summary>
+    ''' Makes the record a copy of itself: a new row with its values (no key), which it then
+    ''' stands for. Returns the key it had.
+    ''' </summary>
+    Protected Function CreateOldPrimaryKey() As Integer
+        Dim key As Integer = PrimaryKey
         If m_row IsNot Nothing AndAlso m_view IsNot Nothing Then
             Dim copy As DataRow = m_view.CreateRow()
             For Each c As DataColumn In m_row.Table.Columns
@@ -159,9 +173,8 @@ End Sub
             Next
             m_row = copy
         End If
-        Name = newName
-        Save()
-    End Sub
+        Return key
+    End Function
 
     Public Sub SaveVersionHistory(ByVal windowID As String, Optional ByVal IsDeleted As Boolean = False, Optional ByVal name As String = "")
 

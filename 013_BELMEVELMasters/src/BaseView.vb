@@ -161,6 +161,13 @@ Public MustInherit Class BaseView
     End Function
 
     ''' <summary>
+    ''' Stops a read the user may not make by throwing; the company keeps no read rights for
+    ''' masters, so every read is allowed.
+    ''' </summary>
+    Protected Sub HasReadPermission()
+    End Sub
+
+    ''' <summary>
     ''' Writes a record's row to the company database (insert, update or delete as the row stands)
     ''' and keeps it in this view.
     ''' </summary>

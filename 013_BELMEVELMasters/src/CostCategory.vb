@@ -208,7 +208,7 @@ Imports UtilityLibrary.Utility
         End If
 
         ' Save any children we may have
-        View.Alias.Save(PrimaryKey)
+        [Alias].Update(PrimaryKey)
 
         ' Always returns true since failure generates an exception
         Return True
@@ -231,7 +231,7 @@ Imports UtilityLibrary.Utility
 
         ' GetXML
         XML = MyBase.GetXML()
-        XML &= [Alias].GetXML()
+        XML &= CType([Alias], BaseView).GetXML()
 
         ' Return what we've done 
         Return XML
@@ -253,19 +253,22 @@ Imports UtilityLibrary.Utility
 #Region " Alias Object Accessor "
 
     ''' <summary>
-    ''' The new alias is created in the alias view held by this entity's View. InternalSave
+    ''' The new alias is created in the alias view held by this entity. InternalSave
     ''' saves that same collection under this record's key.
     ''' </summary>
     Public Function CreateAliasRow() As IAliasCostCategory Implements ICostCategory.CreateAliasRow
-        Return View.Alias.CreateAliasCostCategory()
+        Return New AliasCostCategory(CType([Alias], AliasCostCategoryView))
     End Function
 
     ''' <summary>
     ''' Bracketed because Alias is a reserved word in Visual Basic.
     ''' </summary>
+    Private m_alias As AliasCostCategoryView
+
     Public Shadows ReadOnly Property [Alias]() As IAliasCostCategoryView Implements ICostCategory.Alias
         Get
-            Return View.Alias
+            If m_alias Is Nothing Then m_alias = New AliasCostCategoryView(Me)
+            Return m_alias
         End Get
     End Property
 

@@ -282,7 +282,7 @@ Imports UtilityLibrary.Utility
         End If
 
         ' Save any children we may have
-        View.Alias.Save(CostCentreID)
+        [Alias].Update(CostCentreID)
 
         ' Always returns true since failure generates an exception
         Return True
@@ -310,7 +310,7 @@ Imports UtilityLibrary.Utility
 
         ' GetXML
         XML = MyBase.GetXML()
-        XML &= [Alias].GetXML()
+        XML &= CType([Alias], BaseView).GetXML()
 
         ' Return what we've done 
         Return XML
@@ -323,12 +323,15 @@ Imports UtilityLibrary.Utility
 #Region " Alias Object Accessor "
 
     Public Function CreateAliasRow() As IAliasCostCentre Implements ICostCentre.CreateAliasRow
-        Return View.Alias.CreateAliasCostCentre()
+        Return New AliasCostCentre(CType([Alias], AliasCostCentreView))
     End Function
+
+    Private m_alias As AliasCostCentreView
 
     Public Shadows ReadOnly Property [Alias]() As IAliasCostCentreView Implements ICostCentre.Alias
         Get
-            Return View.Alias
+            If m_alias Is Nothing Then m_alias = New AliasCostCentreView(Me)
+            Return m_alias
         End Get
     End Property
 
@@ -388,11 +391,12 @@ End Class
 #End Region
 
     ''' <summary>
-    ''' Looks the name up through GetByCode, so the name is treated as this view's code.
+    ''' Looks the name up in the view's CostCentreName column.
     ''' </summary>
     Public Function GetCostCentreByName(ByVal name As String) As ICostCentre Implements ICostCentreView.GetCostCentreByName
         Dim costCentre As ICostCentre
-        costCentre = Me.GetByCode(name)
+        Dim rows() As DataRow = DataTable.Select("CostCentreName = '" & name.Replace("'", "''") & "'")
+        costCentre = CType(GetEntity(If(rows.Length > 0, rows(0), Nothing)), ICostCentre)
         Return costCentre
     End Function
 
