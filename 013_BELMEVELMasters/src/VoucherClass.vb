@@ -20,9 +20,9 @@ Partial Public Class VoucherClassGroup : Inherits BaseChildEntity : Implements I
     Public Property ClassGroup() As IAccountGroup Implements IVoucherClassGroup.ClassGroup
         Get
             ' A ZERO_VALUE group id means no group is set, and the getter then returns Nothing.
-            ' Otherwise the group is looked up by id in the Masters account groups.
+            ' Otherwise the group is looked up by id in the account group table.
             If mData(colBaseMetaData, View.ClassGroupID) <> ZERO_VALUE Then
-                Return CType(m_MasterParent, Masters).AccountGroups(mData(colBaseMetaData, View.ClassGroupID))
+                Return CType(New AccountGroupView().GetByPrimaryKey(mData(colBaseMetaData, View.ClassGroupID)), IAccountGroup)
             End If
         End Get
         Set(ByVal Value As IAccountGroup)
@@ -47,7 +47,7 @@ Partial Public Class VoucherClassGroup : Inherits BaseChildEntity : Implements I
     Public Overrides Sub Save(ByVal Id As Integer)
         DBStart()
         Try
-            ' InternalSave runs first so that ClassID holds the key returned by SQLFactory before
+            ' InternalSave runs first so that ClassID holds the key returned by the view's write before
             ' MyBase.Save uses it. Both calls run in one transaction, which DBRollback undoes on
             ' any exception.
             InternalSave(Id)
@@ -84,10 +84,13 @@ Partial Public Class VoucherClassGroup : Inherits BaseChildEntity : Implements I
 #End Region
 
 #Region "Private Functions"
+    ''' <summary>The record's key as its last save returned it.</summary>
+    Private ClassID As Integer
+
     Private Function InternalSave(ByVal OwnerID As Integer) As Boolean
         Dim cSQL As String
 
-        cSQL = SQLFactory.UpdateOrAddVoucherClassGroup(mData)
+        mView.UpdateBaseView(Me) : cSQL = If(PrimaryKey > 0, CStr(PrimaryKey), "")
         If cSQL <> "" Then
             ClassID = cSQL
             Return True
@@ -338,9 +341,9 @@ Partial Public Class VoucherClassLedger : Inherits BaseChildEntity : Implements 
     Public Property ClassLedger() As ILedger Implements IVoucherClassLedger.ClassLedger
         Get
             ' A ZERO_VALUE ledger id means no ledger is set, and the getter then returns Nothing.
-            ' Otherwise the ledger is looked up by id in the Masters ledgers.
+            ' Otherwise the ledger is looked up by id in the ledger table.
             If mData(colBaseMetaData, View.LedgerID) <> ZERO_VALUE Then
-                Return CType(m_MasterParent, Masters).Ledgers(mData(colBaseMetaData, View.LedgerID))
+                Return CType(New LedgerView().GetByPrimaryKey(mData(colBaseMetaData, View.LedgerID)), ILedger)
             End If
         End Get
         Set(ByVal Value As ILedger)
@@ -376,7 +379,7 @@ Partial Public Class VoucherClassLedger : Inherits BaseChildEntity : Implements 
     ''' </summary>
     ''' <remarks></remarks>
     Public Overrides Sub Save(ByVal Id As Integer)
-        ' InternalSave must run first. It writes the row through SQLFactory and stores the
+        ' InternalSave must run first. It writes the row through the view and stores the
         ' returned key in ClassID, which MyBase.Save then receives. The entity id is reset to
         ' NO_ID_VALUE between the two calls. Both calls share one transaction, and any exception
         ' goes to DBRollback.
@@ -419,11 +422,14 @@ Partial Public Class VoucherClassLedger : Inherits BaseChildEntity : Implements 
 RaiseMessage:
         RaiseEvent RequiredFieldEmpty(ErrorMessages.LedgerName)
     End Function
+    ''' <summary>The record's key as its last save returned it.</summary>
+    Private ClassID As Integer
+
     Private Function InternalSave(ByVal OwnerID As Integer) As Boolean
         Dim cSQL As String
-        ' An empty string from SQLFactory means no key came back. ClassID then keeps its old value
+        ' An empty string from the view's write means no key came back. ClassID then keeps its old value
         ' and False is returned.
-        cSQL = SQLFactory.UpdateorAddVoucherClassLedger(mData)
+        mView.UpdateBaseView(Me) : cSQL = If(PrimaryKey > 0, CStr(PrimaryKey), "")
         If cSQL <> "" Then
             ClassID = cSQL
             Return True
