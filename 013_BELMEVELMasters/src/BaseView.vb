@@ -167,6 +167,13 @@ Public MustInherit Class BaseView
     Protected Sub HasReadPermission()
     End Sub
 
+    ''' <summary>The error the view is handling now (inside a Catch, the one caught).</summary>
+    Protected ReadOnly Property Exception() As Exception
+        Get
+            Return Err.GetException()
+        End Get
+    End Property
+
     ''' <summary>
     ''' Writes a record's row to the company database (insert, update or delete as the row stands)
     ''' and keeps it in this view.
