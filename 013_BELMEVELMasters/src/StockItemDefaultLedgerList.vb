@@ -122,7 +122,7 @@ Public Class StockItemDefaultLedgerList
     Public Overloads Overrides Sub Save(ByVal Id As Integer)
         ' The parent ID is stored before validation, so it stays set on this record even when
         ' validation or saving then throws.
-        Me._ParentID = Id
+        Me.OwnerID = Id
         ' Failures are reported by throwing the entity's own Exception object, not by returning a
         ' value, so callers of Save must catch.
         If Not Me.IsValid Then

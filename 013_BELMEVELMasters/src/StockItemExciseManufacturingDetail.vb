@@ -77,7 +77,7 @@ Public Class StockItemExciseManufacturingDetail
     Public Overloads Overrides Sub Save(ByVal ID As Integer)
         ' The parent ID is stored first, so it is set even if validation or saving throws
         ' afterwards.
-        Me._ParentID = ID
+        Me.OwnerID = ID
         ' As in the other child records, a failure surfaces as the entity's Exception, never
         ' as a return value.
         If Not Me.IsValid Then
@@ -216,6 +216,6 @@ Public Class StockItemExciseManufacturingDetailView
     ''' come back in the order listed: item, line ID, duty type, rate, calculation method.
     ''' </summary>
     Protected Overrides Function GetViewQuery() As String
-        Return "SELECT MFtxItemID,ItTxID,ItTxTyOfDuID,ItTxRatOfDu,ItTxMtCaID FROM tblMFTrItemExcise Where MFtxItemID = " & Me.StockItem.ID
+        Return "SELECT MFtxItemID,ItTxID,ItTxTyOfDuID,ItTxRatOfDu,ItTxMtCaID FROM tblMFTrItemExcise Where MFtxItemID = " & OwnerEntity.PrimaryKey
     End Function
 End Class
