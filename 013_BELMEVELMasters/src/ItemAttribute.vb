@@ -674,7 +674,7 @@ Partial Public Class ItemAttribute
         ' CBool accepts "True" or "False" text, or numeric text where nonzero means True. Any
         ' other text, or DBNull from an empty value column, throws InvalidCastException. The
         ' setting is read again each time defaults are applied.
-        Me.MaintainBatches = CBool(CoreDB.GetValue("select value from setupvalues where changewhat = 'Trackbatches'"))
+        Me.MaintainBatches = CBool(New DBMisc().ExecuteQueryReturnField("select value from setupvalues where changewhat = 'Trackbatches'"))
     End Sub
 
 #End Region

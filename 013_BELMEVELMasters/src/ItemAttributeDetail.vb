@@ -169,7 +169,7 @@ End Class
         ' The filter reads as the key field name, an equals sign and the id, for example ID =
         ' 42 when the key field is ID. Because id is an Integer no quoting is needed, but the
         ' field name goes in unbracketed and must be a plain column name.
-        For Each iRow In Me.DataTable.Select(Me.Schema.PrimaryKeyFieldInfo.Name + " = " + id.ToString())
+        For Each iRow In Me.DataTable.Select(Me.PrimaryKeyFieldName + " = " + id.ToString())
             ' The function returns on the first match, and further rows with the same key are
             ' ignored. When nothing matches, the loop does not run and the function returns
             ' Nothing.
