@@ -422,7 +422,7 @@ End Interface
             If Me.HasChildren() Then
                 Throw New Exception("This group or ledger has child member(s), hence can not be deleted.")
             End If
-            Me.View.DeleteEntity(Me)
+            ExecuteIDCommand(CommandOperation.DeleteByKey)
             If Me.m_bIsDefault = False Then
                 MyBase.Delete()
             End If
