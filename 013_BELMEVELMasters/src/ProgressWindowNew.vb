@@ -20,7 +20,7 @@ Friend Class ProgressWindowNew
     Public Shared Sub MoveProgressBar(ByVal Title As String, ByVal ct As CTimer)
         If MySplashForm.prgStatus.Value1 = MySplashForm.prgStatus.Maximum Then MySplashForm.prgStatus.Value1 = 0 Else MySplashForm.prgStatus.PerformStep()
         MySplashForm.lblMsg.Text = Title
-        MySplashForm.lblElapsed.Text = ct.Elapsed
+        MySplashForm.lblElapsed.Text = ct.TimeElapsed
 
     End Sub
     Public Shared Sub MoveProgressBar(ByVal Title As String)
