@@ -161,6 +161,20 @@ Public MustInherit Class BaseView
     End Function
 
     ''' <summary>
+    ''' Stops a read the user may not make by throwing; the company keeps no read rights for
+    ''' masters, so every read is allowed.
+    ''' </summary>
+    Protected Sub HasReadPermission()
+    End Sub
+
+    ''' <summary>The error the view is handling now (inside a Catch, the one caught).</summary>
+    Protected ReadOnly Property Exception() As Exception
+        Get
+            Return Err.GetException()
+        End Get
+    End Property
+
+    ''' <summary>
     ''' Writes a record's row to the company database (insert, update or delete as the row stands)
     ''' and keeps it in this view.
     ''' </summary>
@@ -176,7 +190,9 @@ Public MustInherit Class BaseView
                 da.SelectCommand.Transaction = MasterTransaction.Transaction
                 Using cb As New SqlClient.SqlCommandBuilder(da)
                     cb.QuotePrefix = "[" : cb.QuoteSuffix = "]"
-                    da.InsertCommand = cb.GetInsertCommand()
+                    da.InsertCommand = CType(cb.GetInsertCommand().Clone(), SqlClient.SqlCommand)
+                    ' A new record reads its row back, so it takes the key the table gave it.
+                    If Not String.IsNullOrEmpty(PrimaryKeyFieldName) Then da.InsertCommand.CommandText &= "; SELECT * FROM [" & TableName & "] WHERE [" & PrimaryKeyFieldName & "] = SCOPE_IDENTITY()" : da.InsertCommand.UpdatedRowSource = UpdateRowSource.FirstReturnedRecord
                     da.UpdateCommand = cb.GetUpdateCommand()
                     da.DeleteCommand = cb.GetDeleteCommand()
                     For Each cmd As SqlClient.SqlCommand In New SqlClient.SqlCommand() {da.InsertCommand, da.UpdateCommand, da.DeleteCommand}

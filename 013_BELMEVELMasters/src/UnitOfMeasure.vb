@@ -161,16 +161,16 @@ Imports belmevel.Accounting
                LastCommand = CommandOperation.Update
            Else
                LastCommand = CommandOperation.Add
-               MyBase.RemoteID = CStr(LocalID)
+               SetColumnValue("RemoteID", CStr(LocalID))
            End If
-           Me.View.ExecuteIDCommand(CType(LastCommand, CommandOperation))
+           ExecuteIDCommand(CType(LastCommand, CommandOperation))
            GetResult()
            ResetAllEnums()
            Return True
        End Function
        Private Function IsDuplicateName(ByVal mName As String) As Boolean
            ' Returns True when no unit has this symbol and False when one is found.
-           Return (CType(Me.View.GetByString(CONSTANTS.cFLD_NAME, mName), UnitOfMeasure) Is Nothing)
+           Return mView.DataTable.Select(CONSTANTS.cFLD_NAME & " = '" & mName.Replace("'", "''") & "'").Length = 0
        End Function
        Public Overrides Function IsValid() As Boolean
            HasPermissionToSave()
@@ -188,7 +188,7 @@ Imports belmevel.Accounting
        Public Overrides Sub Delete()
            HasPermissionToDelete()
            BeginTransaction()
-           Me.View.ExecuteIDCommand(CommandOperation.DeleteByKey)
+           ExecuteIDCommand(CommandOperation.DeleteByKey)
            EndTransaction()
        End Sub
 
