@@ -178,8 +178,8 @@ Public Class frmExciseTypeOfDuty
     Public Overloads Sub DeleteEntry() Implements IDataEntry.DeleteEntry
         ' A code of Nothing or -1 means no record is current, so the method returns without asking
         ' anything.
-        If Impact.Code Is Nothing OrElse Impact.Code = -1 Then Exit Sub
-        Dim answer As MsgBoxResult = MsgBox("Do you want to Delete " & Impact.Name & "?", MsgBoxStyle.YesNo)
+        If CStr(Me.Id) = "" OrElse CStr(Me.Id) = "-1" Then Exit Sub
+        Dim answer As MsgBoxResult = MsgBox("Do you want to Delete " & txtExciseTypeOfDuty.Text & "?", MsgBoxStyle.YesNo)
         If answer = MsgBoxResult.Yes Then
             Try
                 If etod Is Nothing Then
@@ -188,7 +188,7 @@ Public Class frmExciseTypeOfDuty
                 With etod
                     ' A failed CInt conversion is raised inside the Try, so it also ends in
                     ' UI_CANT_DEL.
-                    .DeleteByID(CInt(Impact.Code))
+                    .DeleteByID(CInt(Me.Id))
                 End With
             Catch
                 MsgBox(ErrorHandler.CleanString(UI_CANT_DEL))

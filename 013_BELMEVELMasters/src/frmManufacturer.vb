@@ -164,8 +164,8 @@ Public Class frmManufacturer
     Public Overloads Sub DeleteEntry() Implements IDataEntry.DeleteEntry
         ' A code of Nothing or -1 means no record is current, so the method returns without
         ' prompting.
-        If Impact.Code Is Nothing OrElse Impact.Code = -1 Then Exit Sub
-        Dim answer As MsgBoxResult = MsgBox("Do you want to Delete " & Impact.Name & "?", MsgBoxStyle.YesNo)
+        If CStr(Me.Id) = "" OrElse CStr(Me.Id) = "-1" Then Exit Sub
+        Dim answer As MsgBoxResult = MsgBox("Do you want to Delete " & txtManufacturer.Text & "?", MsgBoxStyle.YesNo)
         If answer = MsgBoxResult.Yes Then
             Try
                 If manufacturer Is Nothing Then
@@ -173,7 +173,7 @@ Public Class frmManufacturer
                 End If
                 With manufacturer
                     ' A failed CInt conversion is also caught and reported as UI_CANT_DEL.
-                    .DeleteByID(CInt(Impact.Code))
+                    .DeleteByID(CInt(Me.Id))
                 End With
             Catch
                 MsgBox(ErrorHandler.CleanString(UI_CANT_DEL))
