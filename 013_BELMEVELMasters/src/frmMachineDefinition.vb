@@ -507,7 +507,7 @@ Public Class frmMachineDefinition
             ' it is rejected as invalid input.
             If .SelectedIndex >= 0 OrElse Not CType(cboVendor.SelectedValue, Integer) = 0 Then
                 If .Text = String.Empty Then
-                    sysHelper.ShowRequiredFieldErrorBalloon(cboVendor)
+                    ShowRequiredFieldErrorBalloon(cboVendor)
                     e.Cancel = True
                 Else
                     ' This is the only place the vendor ID is copied into machine for saving.
@@ -535,7 +535,7 @@ Public Class frmMachineDefinition
         With cboWarranty
             If .SelectedIndex >= 0 OrElse Not CType(cboWarranty.SelectedValue, Integer) = 0 Then
                 If .Text = String.Empty Then
-                    sysHelper.ShowRequiredFieldErrorBalloon(cboWarranty)
+                    ShowRequiredFieldErrorBalloon(cboWarranty)
                     e.Cancel = True
                 Else
                     machine.WARRANTY_PERIOD_ID = cboWarranty.SelectedValue
@@ -562,7 +562,7 @@ Public Class frmMachineDefinition
         With cboLocation
             If .SelectedIndex >= 0 OrElse Not CType(cboLocation.SelectedValue, Integer) = 0 Then
                 If .Text = String.Empty Then
-                    sysHelper.ShowRequiredFieldErrorBalloon(cboLocation)
+                    ShowRequiredFieldErrorBalloon(cboLocation)
                     e.Cancel = True
                 Else
                     machine.LOCATION_ID = cboLocation.SelectedValue

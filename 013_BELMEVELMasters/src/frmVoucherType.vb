@@ -476,7 +476,7 @@ Public Class frmVoucherType
         Dim dr As DataRow
         ' The declaration row is dated from the start of the current financial year.
         dr = dsMaster.Tables("Declaration").NewRow()
-        dr("beginDate") = objFinance.FromYear
+        dr("beginDate") = BELMEVELInstance.Features.FinancialYearFrom
         dr("declaration") = txtDeclaration.Text.Trim
         dsMaster.Tables("Declaration").Rows.Add(dr)
 
@@ -828,7 +828,7 @@ Public Class frmVoucherType
             ' instead, dated from the financial year start. The mode is set only when the first
             ' numbering method is selected; otherwise the No cell stays unset.
             dr = dsMaster.Tables(NumberList.DBTableName).NewRow
-            dr(ERestartCOL.Date) = objFinance.FromYear
+            dr(ERestartCOL.Date) = BELMEVELInstance.Features.FinancialYearFrom
             dr(ERestartCOL.Particular) = ""
             If cmbNoMethod.SelectedIndex = 0 Then
                 numberingMethod = NumberingMethodType.auto
@@ -842,7 +842,7 @@ Public Class frmVoucherType
             ' rows.
             For iRow As Integer = 1 To grdRestart.RowCount - 1
                 dr = dsMaster.Tables(NumberList.DBTableName).NewRow
-                dr(ERestartCOL.Date) = objFinance.FromYear
+                dr(ERestartCOL.Date) = BELMEVELInstance.Features.FinancialYearFrom
                 dr(ERestartCOL.Particular) = "Additional"
                 dr(ERestartCOL.No) = EnumRestartNo.auto.ToString
 
@@ -870,7 +870,7 @@ Public Class frmVoucherType
         If iRowCount = 1 Then
             'Changed for Save
             dr = dsMaster.Tables(NumberList.DBTableName).NewRow
-            dr(ERestartCOL.Date) = objFinance.FromYear
+            dr(ERestartCOL.Date) = BELMEVELInstance.Features.FinancialYearFrom
             dr(ERestartCOL.Particular) = ""
             dr(ERestartCOL.No) = "prefix"
             dsMaster.Tables(NumberList.DBTableName).Rows.Add(dr)
@@ -893,7 +893,7 @@ Public Class frmVoucherType
         If iRowCount = 1 Then
             'Changed for Save
             dr = dsMaster.Tables(NumberList.DBTableName).NewRow
-            dr(ERestartCOL.Date) = objFinance.FromYear
+            dr(ERestartCOL.Date) = BELMEVELInstance.Features.FinancialYearFrom
             dr(ERestartCOL.Particular) = ""
             dr(ERestartCOL.No) = "suffix"
             dsMaster.Tables(NumberList.DBTableName).Rows.Add(dr)
