@@ -46,8 +46,8 @@ Public Class frmLCIndentInformation
         ' Starts at 1 so the header row is not summed. Val turns a blank or non-numeric cell into
         ' 0, so empty rows add nothing.
         For i = 1 To grd.Rows.Count - 1
-            dQty = Val(grd.Item(ECol.Quantity, i).Value)
-            dVal = Val(grd.Item(ECol.Value, i).Value)
+            dQty = Val(grd.Item(i, ECol.Quantity).Value)
+            dVal = Val(grd.Item(i, ECol.Value).Value)
 
             dTotQty = dTotQty + dQty
             dTotVal = dTotVal + dVal
@@ -131,7 +131,7 @@ Public Class frmLCIndentInformation
                 dtItem = GetDataTable("SELECT iLCMasterDetailId,iLCMasterId,iItemId,iUnitOfMeasureID,sItemDesc,dQty,dRate,dValue" _
                                     & " FROM tblLCMasterDetail WHERE 1=2")
                 If grd.Rows.Count > 0 Then
-                    grd.Item(ECol.Value, EROW.StartRow).Value = ""
+                    grd.Item(EROW.StartRow, ECol.Value).Value = ""
                 End If
             End If
         End With
@@ -141,11 +141,11 @@ Public Class frmLCIndentInformation
     Private Sub AddNewRow(ByVal rowIndex As Integer)
         With grd
             .Rows.Add()
-            .Item(0, rowIndex).Row.Selectable = False
+            .Item(rowIndex, 0).Enabled = False
             ' After the add, Rows.Count - 1 is the new row's index, and it is shown as its serial
             ' number.
-            .Item(0, rowIndex).Value = .Rows.Count - 1
-            .Item(0, rowIndex).Tag = -1
+            .Item(rowIndex, 0).Value = .Rows.Count - 1
+            .Item(rowIndex, 0).Tag = -1
         End With
     End Sub
 
@@ -156,12 +156,12 @@ Public Class frmLCIndentInformation
             While rowIndex <= dtItem.Rows.Count - 1
                 ' The Description tag holds the detail ID. GetData writes it back as
                 ' iLCMasterDetailId.
-                .Item(ECol.Description, rowIndex + 1).Tag = dtItem.Rows(rowIndex).Item("iLCMasterDetailId")
-                .Item(ECol.Description, rowIndex + 1).Value = dtItem.Rows(rowIndex).Item("sItemDesc")
-                .Item(ECol.Quantity, rowIndex + 1).Value = dtItem.Rows(rowIndex).Item("dQty")
-                .Item(ECol.Unit, rowIndex + 1).Value = dtItem.Rows(rowIndex).Item("iUnitOfMeasureID")
-                .Item(ECol.Rate, rowIndex + 1).Value = dtItem.Rows(rowIndex).Item("dRate")
-                .Item(ECol.Value, rowIndex + 1).Value = dtItem.Rows(rowIndex).Item("dValue")
+                .Item(rowIndex + 1, ECol.Description).Tag = dtItem.Rows(rowIndex).Item("iLCMasterDetailId")
+                .Item(rowIndex + 1, ECol.Description).Value = dtItem.Rows(rowIndex).Item("sItemDesc")
+                .Item(rowIndex + 1, ECol.Quantity).Value = dtItem.Rows(rowIndex).Item("dQty")
+                .Item(rowIndex + 1, ECol.Unit).Value = dtItem.Rows(rowIndex).Item("iUnitOfMeasureID")
+                .Item(rowIndex + 1, ECol.Rate).Value = dtItem.Rows(rowIndex).Item("dRate")
+                .Item(rowIndex + 1, ECol.Value).Value = dtItem.Rows(rowIndex).Item("dValue")
                 rowIndex = rowIndex + 1
             End While
         End With
@@ -196,14 +196,14 @@ Public Class frmLCIndentInformation
             rowNew = dtDetl.NewRow()
             ' Every row gets a master ID of 0, because the grid does not know the master ID.
             rowNew("iLCMasterId") = iLCMasterID
-            rowNew("iLCMasterDetailId") = grd.Item(ECol.Description, iRowCount).Tag
-            rowNew("sItemDesc") = grd.Item(ECol.Description, iRowCount).Value
-            _Qty = grd.Item(ECol.Quantity, iRowCount).Value
+            rowNew("iLCMasterDetailId") = grd.Item(iRowCount, ECol.Description).Tag
+            rowNew("sItemDesc") = grd.Item(iRowCount, ECol.Description).Value
+            _Qty = grd.Item(iRowCount, ECol.Quantity).Value
             rowNew("dQty") = _Qty
-            rowNew("iUnitOfMeasureID") = Val(grd.Item(ECol.Unit, iRowCount).Value)
-            _Rate = grd.Item(ECol.Rate, iRowCount).Value
+            rowNew("iUnitOfMeasureID") = Val(grd.Item(iRowCount, ECol.Unit).Value)
+            _Rate = grd.Item(iRowCount, ECol.Rate).Value
             rowNew("dRate") = _Rate
-            rowNew("dValue") = grd.Item(ECol.Value, iRowCount).Value
+            rowNew("dValue") = grd.Item(iRowCount, ECol.Value).Value
             dTotQty = dTotQty + Val(_Qty)
             dTotVal = dTotVal + (_Rate * _Qty)
             dtDetl.Rows.Add(rowNew)
@@ -224,13 +224,13 @@ Public Class frmLCIndentInformation
                 Case 0
 
                 Case ECol.Quantity
-                    If grd.Item(ECol.Rate, rowIndex).Value = "" Then Exit Select
+                    If grd.Item(rowIndex, ECol.Rate).Value = "" Then Exit Select
                     ' Value is quantity times rate, for example 12 × 250 = 3000. It is only set
                     ' when the rate cell is not blank.
-                    .Item(ECol.Value, rowIndex).Value = (Val(grd.Item(ECol.Quantity, rowIndex).Value) * Val(grd.Item(ECol.Rate, rowIndex).Value))
+                    .Item(rowIndex, ECol.Value).Value = (Val(grd.Item(rowIndex, ECol.Quantity).Value) * Val(grd.Item(rowIndex, ECol.Rate).Value))
                 Case ECol.Rate
-                    If grd.Item(ECol.Quantity, rowIndex).Value = "" Then Exit Select
-                    .Item(ECol.Value, rowIndex).Value = (Val(grd.Item(ECol.Quantity, rowIndex).Value) * Val(grd.Item(ECol.Rate, rowIndex).Value))
+                    If grd.Item(rowIndex, ECol.Quantity).Value = "" Then Exit Select
+                    .Item(rowIndex, ECol.Value).Value = (Val(grd.Item(rowIndex, ECol.Quantity).Value) * Val(grd.Item(rowIndex, ECol.Rate).Value))
             End Select
 
             ' The totals are recalculated after any validated cell, not only after quantity or
