@@ -957,7 +957,7 @@ Partial Public Class frmStkItem
     ''' Returns the fixed identifier under which this form is registered.
     ''' </summary>
     Public Function GetWindowID() As String Implements IWindowID.GetWindowID
-        Return WindowIDs.frmStkItem
+        Return BELMEVEL.WID.Masters.MultiMode.Inventory.StockItem
 
     End Function
 
