@@ -127,7 +127,7 @@ Partial Public Class frmRateOfExchange : Inherits MasterBaseNew : Implements IDa
 
       dt = Me.ConWin.GetDataTable("SELECT DateofChange FROM tblEffectiveDateofChanges WHERE pkEffectiveDateID = " & iId)
       ' Exactly one row is expected for an effective-date ID. Anything else makes the picker and
-      ' grid fall back to ApplicationStartDate.
+      ' grid fall back to the start of the financial year.
       If dt.Rows.Count = 1 Then
         dtDateOfExchange = CDate(dt.Rows(0).Item("DateofChange"))
         ' When the date differs, only the picker is set here. The grid is filled directly only
@@ -138,8 +138,8 @@ Partial Public Class frmRateOfExchange : Inherits MasterBaseNew : Implements IDa
           Me.FillExchangeRatesNew(dtDateOfExchange)
         End If
       Else
-        Me.DTP_DateOfExchange.Text = UtilityLibrary.ApplicationStartDate
-        Me.FillExchangeRatesNew(UtilityLibrary.ApplicationStartDate)
+        Me.DTP_DateOfExchange.Text = BELMEVELInstance.Features.FinancialYearFrom
+        Me.FillExchangeRatesNew(BELMEVELInstance.Features.FinancialYearFrom)
       End If
     End If
   End Sub
