@@ -69,7 +69,7 @@ Public Class frmLCMaterialReceivingDetails
 
     Private Sub FillCurrency()
         ' Column 0 is used as the currency key and column 1 as its display name.
-        Dim dtCurrency As DataTable = New DataManager().GetAllCurrency()
+        Dim dtCurrency As DataTable = GetDataTable("SELECT distinct iCurrencyId,sCurrencyCode,sCurrencyName FROM tblCurrency")
         Dim drNewRow As DataRow = dtCurrency.NewRow
 
         ' The placeholder row goes at index 0 with key -1, so no real currency is shown as chosen
@@ -78,7 +78,7 @@ Public Class frmLCMaterialReceivingDetails
         drNewRow.Item(dtCurrency.Columns(1)) = "--Select--"
         dtCurrency.Rows.InsertAt(drNewRow, 0)
 
-        cmbLocalCurrency.Provider = DataProviderFactory.GetDataProvider()
+        cmbLocalCurrency.Provider = New DBMisc()
         cmbLocalCurrency.DisplayMember = dtCurrency.Columns(1).ColumnName
         cmbLocalCurrency.ValueMember = dtCurrency.Columns(0).ColumnName
         cmbLocalCurrency.DataSource = dtCurrency
