@@ -699,6 +699,15 @@ Partial Public Class frmStkItem
 
 #End Region
 
+#Region " FillBarcodeCombo "
+
+    ''' <summary>Lists the barcode symbologies an item can print with.</summary>
+    Private Sub FillBarcodeCombo()
+        cboBarcodeType.DataSource = [Enum].GetValues(GetType(eBarcodeSymbology))
+    End Sub
+
+#End Region
+
 #Region " FillManufacturerCombo "
 
     Private Sub FillManufacturerCombo()
