@@ -52,6 +52,14 @@ Partial Friend Class frmScenario
 		FillList(lst_Include, "Select tblPrimaryVoucherType.Primary_VoucherType,tblScenario_Include.pkPrimaryID from tblPrimaryVoucherType,tblScenario_Include	where tblPrimaryVoucherType.PkPrimaryID=tblScenario_Include.PkPrimaryID and fkScenarioID = " & scenario.ID & " order by tblPrimaryVoucherType.PkPrimaryID", "Primary_VoucherType", "pkPrimaryID")
 		FillList(lst_Exclude, "Select tblPrimaryVoucherType.Primary_VoucherType,tblScenario_Exclude.pkPrimaryID from tblPrimaryVoucherType,tblScenario_Exclude	where tblPrimaryVoucherType.PkPrimaryID=tblScenario_Exclude.PkPrimaryID and fkScenarioID = " & scenario.ID & " order by tblPrimaryVoucherType.PkPrimaryID", "Primary_VoucherType", "pkPrimaryID")
 	End Sub
+
+	''' <summary>Fills a list with the rows of sql: each item shows displayMember and carries valueMember as its ID.</summary>
+	Private Sub FillList(ByVal lst As ListBox, ByVal sql As String, ByVal displayMember As String, ByVal valueMember As String)
+		lst.Items.Clear()
+		For Each dr As DataRow In ConWin.GetDataTable(sql).Rows
+			lst.Items.Add(New ListBoxItem(CStr(dr(displayMember)), CInt(dr(valueMember))))
+		Next
+	End Sub
 #End Region
 
 #Region "Fill UnderView Combo"
