@@ -699,6 +699,15 @@ Partial Public Class frmStkItem
 
 #End Region
 
+#Region " FillBarcodeCombo "
+
+    ''' <summary>Lists the barcode symbologies an item can print with.</summary>
+    Private Sub FillBarcodeCombo()
+        cboBarcodeType.DataSource = [Enum].GetValues(GetType(eBarcodeSymbology))
+    End Sub
+
+#End Region
+
 #Region " FillManufacturerCombo "
 
     Private Sub FillManufacturerCombo()
@@ -957,7 +966,7 @@ Partial Public Class frmStkItem
     ''' Returns the fixed identifier under which this form is registered.
     ''' </summary>
     Public Function GetWindowID() As String Implements IWindowID.GetWindowID
-        Return WindowIDs.frmStkItem
+        Return BELMEVEL.WID.Masters.MultiMode.Inventory.StockItem
 
     End Function
 
