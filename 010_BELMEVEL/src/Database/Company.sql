@@ -765,3 +765,29 @@ CREATE TABLE tac_financialTrn (
     TAC_FINANCIALTRN_OWNERCLASSID nvarchar(20) NULL
 )
 GO
+
+-- ===================================================================================
+-- Masters the import bridge writes (009 ImportBridge: Tally GROUP, LEDGER, STOCKGROUP).
+-- ===================================================================================
+-- Account groups: ParentID is the parent group (0 under a primary group), PrimaryGroup 1 for
+-- a Tally primary group (004 UpdateChild UPDATE Group, 013 AccountGroup ParentID, 009 ImportBridge).
+CREATE TABLE [Group] (
+    GroupID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Name nvarchar(255) NULL,
+    ParentID int NULL,
+    Heading bit NOT NULL DEFAULT 0,
+    PrimaryGroup bit NOT NULL DEFAULT 0,
+    Expanded bit NOT NULL DEFAULT 0
+)
+GO
+-- The account group a ledger is under (013 frmTestLedger ParentID, 009 ImportBridge).
+ALTER TABLE LEDGER ADD ParentID int NULL
+GO
+-- Stock groups: ParentID is the parent stock group, 0 at the top (004 UpdateChild
+-- UpdateTable("StockGroup", "ParentID"), 009 ImportBridge).
+CREATE TABLE StockGroup (
+    StockGroupID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Name nvarchar(255) NULL,
+    ParentID int NULL
+)
+GO
