@@ -165,6 +165,8 @@ Partial Public Class frmWizard
                 NextStep()
             Else
                 NextStep()
+                ' The last import page (step 3) is the update itself.
+                If currentStep = 3 Then ImportFile()
             End If
         Else
             Exit Sub
@@ -318,6 +320,7 @@ Partial Public Class frmWizard
         Dim bKill As Boolean = False
 
         If bKill = False Then
+            ImportXMLfile()
             Me.PrgBar.Value = 50
             MsgBox("Update completed", MsgBoxStyle.OkOnly, "BELMEVEL.Bridge")
         Else
@@ -347,6 +350,8 @@ errhandler:
         If System.IO.File.Exists(GetSetting("Bridge", "Import", "File1") & "~temp.mdb") Then
             System.IO.File.Delete(GetSetting("Bridge", "Import", "File1") & "~temp.mdb")
         End If
+        ' Masters (Master Data) and the day book (Export File) into the company (Database Location).
+        Dim bridge As New ImportBridge(Me.txtDBPath.Text, Me.txtMaster.Text, Me.txtDataFileName.Text)
     End Sub
 #End Region
 #Region "Wizard related Methods"
@@ -382,8 +387,8 @@ errhandler:
             Frame3.Visible = False
         Else
             frame1.Visible = False
-            Frame2.Visible = True
-            Frame3.Visible = False
+            Frame2.Visible = (stepNumber = 2)
+            Frame3.Visible = (stepNumber = 3)
             cmdNext.Text = "&Next"
         End If
         ' UpDate the navigation buttons
@@ -405,9 +410,13 @@ errhandler:
         Me.dtYearStartDate.Visible = False
         GoToStep(1)
     End Sub
-    ''' <summary>Sets the wizard up for import: as for export, with the Tally year-start date shown.</summary>
+    ''' <summary>
+    ''' Sets the wizard up for import: as for export, with the Tally year-start date shown and a
+    ''' third page on which the data is updated.
+    ''' </summary>
     Private Sub Frmwizard_Import()
         frmWizard_Creation()
+        Me.WizardPageSequence.Add(New Label With {.Text = "Update the data"})
         Me.Label5.Visible = True
         Me.dtYearStartDate.Visible = True
     End Sub
