@@ -154,7 +154,7 @@ Public Class ImportBridge
         store = Function(name As String) As Integer
                     If lookup.ContainsKey(name) Then Return lookup(name)
                     Dim parent As String = ""
-                    parents.TryGetValue(name, parent)
+                    If Not parents.TryGetValue(name, parent) Then parent = ""
                     If IsPrimary(parent) OrElse String.Equals(parent, name, StringComparison.OrdinalIgnoreCase) Then parent = ""
                     Dim parentId As Integer = If(parent = "", 0, store(parent))
                     If markPrimary Then Return AddMaster(rs, lookup, idField, "Name", name, "ParentID", parentId, "PrimaryGroup", parent = "")

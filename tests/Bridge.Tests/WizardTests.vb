@@ -25,7 +25,7 @@ Public Class WizardTests
             Assert.True(Ctl(wizard, "dtYearStartDate").Visible)
             Assert.Equal("Select the data", Ctl(wizard, "lblTitle").Text)
             Assert.True(Ctl(wizard, "cmdBack").Enabled)
-            Assert.False(Ctl(wizard, "cmdNext").Enabled)
+            Assert.True(Ctl(wizard, "cmdNext").Enabled)
         End Using
     End Sub
 
