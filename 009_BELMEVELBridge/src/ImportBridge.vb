@@ -94,7 +94,7 @@ Public Class ImportBridge
 
     ''' <summary>True for Tally's primary level: an empty parent or PRIMARY.</summary>
     Private Shared Function IsPrimary(ByVal parent As String) As Boolean
-        Return parent.Trim(Chr(4), " "c) = "" OrElse parent = PRIMARY OrElse parent.Trim(Chr(4), " "c) = "Primary"
+        Return parent = "" OrElse parent = PRIMARY
     End Function
 
     ''' <summary>Opens a master table as a recordset and fills lookup with its rows' names and IDs.</summary>
