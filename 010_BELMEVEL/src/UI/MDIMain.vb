@@ -350,6 +350,7 @@ Partial Public Class MDIMain
                 CheckDataSyncStatus()
             End If
             LoadBELMEVELUserImage()
+            SetCaptions()
             Me.BarAndDockingController1.PaintStyleName = "Office2003"
             If mCloudDb Then
                 MoneyToolbar.AddCustomButton(btnSaveLiveOffcie)
@@ -985,9 +986,12 @@ eh:
         End Try
     End Sub
 
-    ''' <summary>Titles the main window after the program and the active screen.</summary>
+    ''' <summary>Titles the main window after the program, the open company and the active screen.</summary>
     Private Sub SetCaptions()
-        Me.Text = If(Me.ActiveMdiChild Is Nothing, CCaptionTPlusPlus, CCaptionTPlusPlus & " - " & Me.ActiveMdiChild.Text)
+        Dim sCaption As String = CCaptionTPlusPlus
+        Dim company As CompanyAccount = If(BELMEVELInstance Is Nothing, Nothing, TryCast(BELMEVELInstance.Company, CompanyAccount))
+        If company IsNot Nothing Then sCaption &= " - " & company.Name
+        Me.Text = If(Me.ActiveMdiChild Is Nothing, sCaption, sCaption & " - " & Me.ActiveMdiChild.Text)
     End Sub
 
     ''' <summary>Checks the internet connection in the background and shows the result.</summary>

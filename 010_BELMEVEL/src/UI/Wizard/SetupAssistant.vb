@@ -155,6 +155,11 @@ Friend Class SetupAssistant
 
 #Region "ButtonNext_Click"
     Private Sub ButtonNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonNext.Click
+        ' Finish on the completion page closes the assistant with OK, which creates the company.
+        If TypeOf Me.Tag Is Completion Then
+            Me.DialogResult = DialogResult.OK
+            Return
+        End If
         LoadPage(True, True)
     End Sub
 

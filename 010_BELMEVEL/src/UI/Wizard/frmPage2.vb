@@ -64,12 +64,12 @@ Friend Class frmPage2
         Return True
     End Function
 
-    Private Sub chkUseIndianVAT_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkUseIndianVAT_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkUseIndianVAT.CheckedChanged
         Me.lblState.Enabled = Me.chkUseIndianVAT.Checked
         Me.cboStateCode.Enabled = Me.chkUseIndianVAT.Checked
     End Sub
 
-    Private Sub cboCountry_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub cboCountry_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cboCountry.Validating
         ' Exact, case-sensitive match. Choosing India only relabels; it does not re-enable the
         ' state controls.
         If Me.cboCountry.Text = "India" Then

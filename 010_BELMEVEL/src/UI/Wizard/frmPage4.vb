@@ -14,7 +14,7 @@ Namespace UI.Wizard
 
         Public Function NextPage() As String Implements BELMEVEL.IWizardPage.NextPage
 
-            Return ""
+            Return "BELMEVEL.UI.Wizard.frmPageFBT"
 
         End Function
 

@@ -7,6 +7,7 @@ Friend Class frmPageFBT
     Implements IWizardPage
 
     Public Function NextPage() As String Implements IWizardPage.NextPage
+        Return "BELMEVEL.UI.Wizard.frmPageTCSDetails"
 
     End Function
 

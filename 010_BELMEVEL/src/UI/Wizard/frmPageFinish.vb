@@ -19,6 +19,7 @@ Friend Class frmPageFinish
     End Sub
 
     Public Function NextPage() As String Implements IWizardPage.NextPage
+        Return "BELMEVEL.UI.Wizard.Completion"
 
     End Function
 

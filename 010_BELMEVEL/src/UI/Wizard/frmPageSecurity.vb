@@ -16,6 +16,9 @@ Friend Class frmPageSecurity
     End Sub
 
     Public Function NextPage() As String Implements IWizardPage.NextPage
+        ' The password page only when security is enabled.
+        If CStr(RadioGroup1.EditValue) = "Y" Then Return "BELMEVEL.UI.Wizard.frmPageSecurityPwd"
+        Return "BELMEVEL.UI.Wizard.frmPageFinish"
 
     End Function
 

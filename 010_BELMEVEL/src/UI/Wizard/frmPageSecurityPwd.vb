@@ -16,6 +16,7 @@ Friend Class frmPageSecurityPwd
     End Sub
 
     Public Function NextPage() As String Implements IWizardPage.NextPage
+        Return "BELMEVEL.UI.Wizard.frmPageFinish"
 
     End Function
 

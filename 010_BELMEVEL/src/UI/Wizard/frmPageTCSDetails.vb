@@ -23,11 +23,11 @@ Friend Class frmPageTCSDetails
     ''' name.
     ''' </summary>
     Public Function NextPage() As String Implements IWizardPage.NextPage
-        Return "BELMEVEL.UI.Wizard.FiscalYear"
+        Return "BELMEVEL.UI.Wizard.frmPageSecurity"
     End Function
 
     Public Function PreviousPage() As String Implements IWizardPage.PreviousPage
-        Return "BELMEVEL.UI.Wizard.ServiceTaxInfo"
+        Return "BELMEVEL.UI.Wizard.frmPageFBT"
     End Function
   
     Public Sub OnActivate() Implements IWizardPage.OnActivate
