@@ -23,8 +23,17 @@ Public Module UtilityGlobals
     Public Progress As New ProgressDisplay
     Public gObjAppindexs As Appindexs
 
-    ''' <summary>The company opened when none is named.</summary>
-    Public DefaultMDBPath As String = "BELMEVEL"
+    ''' <summary>The company opened when none is named; kept in the user's settings, so the
+    ''' company made last is the one the next start opens.</summary>
+    Public Property DefaultMDBPath() As String
+        Get
+            Return My.Settings.DefaultMDBPath
+        End Get
+        Set(ByVal value As String)
+            My.Settings.DefaultMDBPath = value
+            My.Settings.Save()
+        End Set
+    End Property
     Public VersionName As String = "1.0"
     Public gCompanyName As String
     Public gFromDate As Date = New Date(Today.Year - If(Today.Month < 4, 1, 0), 4, 1)

@@ -34,6 +34,18 @@ Namespace My
                 Me("UserID") = value
             End Set
         End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("BELMEVEL")> _
+        Public Property DefaultMDBPath() As String
+            Get
+                Return CType(Me("DefaultMDBPath"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("DefaultMDBPath") = value
+            End Set
+        End Property
     End Class
 End Namespace
 
