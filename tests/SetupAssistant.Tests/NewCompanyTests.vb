@@ -103,6 +103,23 @@ Public Class NewCompanyTests
         Assert.Equal(0, CInt(cDBMisc.ExecuteQueryReturnField("SELECT Authentication FROM Users WHERE UserID = 0")))
     End Sub
 
+    ''' <summary>Next leads from the first page through every page to the completion page, whose
+    ''' Finish closes the assistant; the password page only when security is on.</summary>
+    <Fact>
+    Public Sub NextLeadsFromTheFirstPageToTheCompletionPage()
+        Dim visited As New List(Of String)
+        Dim page As String = "BELMEVEL.UI.Wizard.CompanySelect"
+        Do While page <> "BELMEVEL.UI.Wizard.Completion"
+            Dim t As Type = CType(ProgramAssembly.GetType("BELMEVEL.UI.Wizard.WizardPages").GetMethod("PageType", Flags).Invoke(Nothing, New Object() {page}), Type)
+            Assert.NotNull(t)
+            visited.Add(t.Name)
+            Dim p As Object = Activator.CreateInstance(t, True)
+            If visited.Last() = "frmPageSecurity" Then CType(Ctl(p, "RadioGroup1"), DevExpress.XtraEditors.RadioGroup).EditValue = "Y"
+            page = CStr(Run(p, "NextPage"))
+        Loop
+        Assert.Equal({"CompanySelect", "frmPage2", "frmPage3", "frmPage4", "frmPageFBT", "frmPageTCSDetails", "frmPageSecurity", "frmPageSecurityPwd", "frmPageFinish"}, visited.ToArray())
+    End Sub
+
     <Fact>
     Public Sub WithoutACompanyNameNoCompanyIsCreated()
         Assert.False(Finish("   ", "Y", "secret"))

@@ -8,7 +8,7 @@ Imports System.IO
 Public Class StandInServer
     Implements IDisposable
 
-    Public Const Port As Integer = 14393
+    Public Const Port As Integer = 14394
     Public ReadOnly DataFolder As String = Path.Combine(Path.GetTempPath(), "setup-tests-sql-" & Guid.NewGuid().ToString("N"))
 
     Public Sub New()
