@@ -151,6 +151,16 @@ End Class
 	Public Property HasStockItem() As Boolean Implements IBudgetPeriod.HasStockItem
 	Public Property StartingFrom() As Date Implements IBudgetPeriod.StartingFrom
 
+	''' <summary>The period's start and end dates as one pair (StartingFrom and EndingAt).</summary>
+	Public Property DateRange() As BELMEVEL.Date.DateRange
+		Get
+			Return New BELMEVEL.Date.DateRange(StartingFrom, EndingAt)
+		End Get
+		Set(ByVal value As BELMEVEL.Date.DateRange)
+			StartingFrom = value.StartDate : EndingAt = value.EndDate
+		End Set
+	End Property
+
 	''' <summary>The budget the period belongs to (0 for a new budget), as the budget details screen keeps it.</summary>
 	Public Budget_ID As Integer
 	''' <summary>The period's amounts as the budget details screen edits them.</summary>

@@ -181,7 +181,7 @@
 #Region "  Internal implementation  "
 
     Protected Overrides Function GetView() As IBaseView
-        Return New BudgetView(Me)
+        Return m_view
 
     End Function
 
@@ -203,7 +203,7 @@
     Public Function CreateBudgetPeriod() As IBudgetPeriod Implements IBudget.CreateBudgetPeriod
         'CHECK EFFECTIVE FROM DATE CANNOT BE DUPLICATED. THIS IS DONE IN BUDGETPERIOD 
         'SAVE() FUNCTION.
-        Dim pBudgetPeriod As New BudgetPeriod(Nothing, Me.BudgetPeriods)
+        Dim pBudgetPeriod As New BudgetPeriod(Me.BudgetPeriods, Nothing)
         ' Start and end read the clock separately, so the end may be a few ticks after the start.
         ' A new period covers only the current moment until its range is changed.
         pBudgetPeriod.DateRange = New BELMEVEL.Date.DateRange(DateTime.Now, DateTime.Now)
