@@ -380,13 +380,11 @@ Partial Public Class VoucherClassLedger : Inherits BaseChildEntity : Implements 
     ''' <remarks></remarks>
     Public Overrides Sub Save(ByVal Id As Integer)
         ' InternalSave must run first. It writes the row through the view and stores the
-        ' returned key in ClassID, which MyBase.Save then receives. The entity id is reset to
-        ' NO_ID_VALUE between the two calls. Both calls share one transaction, and any exception
-        ' goes to DBRollback.
+        ' returned key in ClassID, which MyBase.Save then receives. Both calls share one
+        ' transaction, and any exception goes to DBRollback.
         DBStart()
         Try
             InternalSave(Id)
-            m_nEntityID = NO_ID_VALUE
             MyBase.Save(ClassID)
             DBCommit()
         Catch ex As Exception

@@ -76,13 +76,12 @@ Partial Public Class VoucherPOSLedger : Inherits BaseChildEntity : Implements IV
     ''' </summary>
     ''' <remarks></remarks>
     Public Overrides Sub Save(ByVal Id As Integer)
-        ' InternalSave runs first and stores the key returned by the view's write in POSLedgerID. The
-        ' entity id is then reset to NO_ID_VALUE, and MyBase.Save receives POSLedgerID. One
-        ' transaction covers both calls, and any exception goes to DBRollback.
+        ' InternalSave runs first and stores the key returned by the view's write in POSLedgerID, and
+        ' MyBase.Save receives POSLedgerID. One transaction covers both calls, and any exception
+        ' goes to DBRollback.
         DBStart()
         Try
             InternalSave(Id)
-            m_nEntityID = NO_ID_VALUE
             MyBase.Save(POSLedgerID)
             DBCommit()
         Catch ex As Exception

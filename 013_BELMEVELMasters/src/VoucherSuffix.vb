@@ -20,13 +20,13 @@ Public Class VoucherSuffixView
 
 #Region "Constructor"
     Public Sub New(ByVal owner As VoucherTypes, ByVal bLoadAllData As Boolean)
-        MyBase.New(owner, Nothing, Nothing)
+        MyBase.New(owner, "VoucherSuffix", "SuffixID")
     End Sub
     Public Sub New(ByVal owner As VoucherTypes)
-        MyBase.New(owner, Nothing, Nothing)
+        MyBase.New(owner, "VoucherSuffix", "SuffixID")
     End Sub
     Public Sub New()
-        MyBase.New(Nothing, Nothing, Nothing)
+        MyBase.New(Nothing, "VoucherSuffix", "SuffixID")
     End Sub
 #End Region
 
@@ -37,7 +37,7 @@ Public Class VoucherSuffixView
     ''' </summary>
     Public Overrides ReadOnly Property OwnerEntityFieldName() As String
         Get
-            Return MyDocTypeTableDef.cVoucherTypeId.Name
+            Return "VTypeID"
         End Get
     End Property
 #End Region
@@ -78,18 +78,13 @@ Public Class VoucherSuffix
 #Region "Constructor"
 
     Public Sub New(ByVal _view As VoucherSuffixView, ByVal row As DataRow)
-        MyBase.New(_view)
+        MyBase.New(_view, row)
 
         ' A NULL particulars column comes back as an empty string, never Nothing.
-        m_039Particulars = row(MyDocTypeTableDef.c039Particulars.Name).ToString
+        m_039Particulars = row("Particulars").ToString
         ' CDate parses the column's text in the current culture, so a NULL restart date
         ' becomes an empty string and throws here. Every loaded row must carry a restart date.
-        m_dtRestartFrom = CDate(row(MyDocTypeTableDef.cRestartDateTime.Name).ToString)
-
-        ' Deleting goes through the generic procedure, keyed by both the row Id and its GUID.
-        Call SetDeleteSP("Trn_Generic_Delete")
-        Call AddParameterToDeleteSP(MyDocTypeTableDef.cId.Name)
-        Call AddParameterToDeleteSP(MyDocTypeTableDef.cGUID.Name, DbType.Guid)
+        m_dtRestartFrom = CDate(row("RestartFrom").ToString)
     End Sub
 
     Public Sub New(ByVal _view As VoucherSuffixView)
@@ -149,27 +144,11 @@ Public Class VoucherSuffix
 #Region "Private"
 
     Private Function InternalSave(ByVal OwnerID As Integer) As Boolean
-        ' Any status other than updated, including a new entry, takes the insert procedure.
-        Dim sp As String = cSpInsertVoucherTypeSuffix
-        If (m_entityStatus = EntityStatus.enUpdated) Then
-            sp = cSpUpdateVoucherTypeSuffix
-        End If
-
-        Call SetSaveSP(sp)
-        Call AddParameterToSaveSP(cId, DbType.Int32)
-        Call AddParameterToSaveSP(MyDocTypeTableDef.cVoucherTypeId.Name, DbType.Int32)
-        Call AddParameterToSaveSP(cGuid, DbType.Guid)
-        Call AddParameterToSaveSP(cCommand, DbType.String)
-
-        Call AddParameterToSaveSP(c039Particulars, DbType.String)
-        Call AddParameterToSaveSP(cRestartDateTime, DbType.DateTime)
-
-        Call AddParameterToSaveSP(MyDocTypeTableDef.cCreatedBy.Name, DbType.Int32)
-        Call AddParameterToSaveSP(MyDocTypeTableDef.cCreatedDt.Name, DbType.DateTime)
-        Call AddParameterToSaveSP(MyDocTypeTableDef.cModifiedBy.Name, DbType.Int32)
-        Call AddParameterToSaveSP(MyDocTypeTableDef.cLastModifiedDt.Name, DbType.DateTime)
-
-        ' This only names the procedure and its parameters, so it always returns True.
+        ' The row keeps its owner's key and this entry's values; the view's write inserts a new row
+        ' and updates a loaded one.
+        SetColumnValue(View.OwnerEntityFieldName, OwnerID)
+        SaveEntity(Me)
+        mView.UpdateBaseView(Me)
         Return True
     End Function
 
