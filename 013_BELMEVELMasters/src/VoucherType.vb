@@ -41,6 +41,9 @@ Imports Extension
     Private mRestartNumbering As VoucherRestartNumbering
     Private mVoucherClass As VoucherClass
     Private mPOSLedger As VoucherPOSLedger
+    ''' <summary>The type's child views, built on first use.</summary>
+    Private mPrefixView As VoucherPrefixView, mSuffixView As VoucherSuffixView, mRestartNumberingView As VoucherRestartNumberingView
+    Private mVoucherClassView As VoucherClassView, mPOSLedgerView As VoucherPOSLedgerView
 
     Private mAsMfgJrnl As Boolean
     Private mNumberingTypeID As BELMEVEL.eNumberingType
@@ -381,9 +384,9 @@ Imports Extension
     End Property
     Public ReadOnly Property HasVoucherClass() As Boolean
         Get
-            ' This reads mView directly, so it needs a view-backed instance. It is True as
+            ' It is True as
             ' soon as CreateClassRow has added a child, even before saving.
-            Return 0 < Me.mView.ChildView.Count
+            Return 0 < CType(Me.VoucherClass, VoucherClassView).ChildList.Count
         End Get
     End Property
     ''' <summary>
@@ -414,7 +417,7 @@ Imports Extension
     ''' </summary>
     Private Sub VClassID()
         Me.VClassIDs = String.Empty
-        For Each VoucherClass As VoucherClass In Me.View.ChildView
+        For Each VoucherClass As VoucherClass In CType(Me.VoucherClass, VoucherClassView).ChildList
             Me.VClassIDs &= VoucherClass.VoucherClassID & ","
         Next
     End Sub
@@ -577,65 +580,65 @@ Imports Extension
     ''' stays in the field. The new row is parented to this type but not added to any view.
     ''' </summary>
     Public Function CreatePrefixRow() As BELMEVEL.IVoucherPrefix Implements BELMEVEL.IVoucherType.CreatePrefixRow
-        mPrefix = New BELMEVEL.Masters.VoucherPrefix
-        mPrefix.SetParent(Me)
+        mPrefix = New BELMEVEL.Masters.VoucherPrefix(CType(Prefix, VoucherPrefixView))
 
 
         Return mPrefix
     End Function
     Public ReadOnly Property Prefix() As BELMEVEL.IVoucherPrefixView Implements BELMEVEL.IVoucherType.Prefix
         Get
-            Return mView.Prefix
+            If mPrefixView Is Nothing Then mPrefixView = New VoucherPrefixView(Me)
+            Return mPrefixView
         End Get
     End Property
     Public Function CreateSuffixRow() As BELMEVEL.IVoucherSuffix Implements BELMEVEL.IVoucherType.CreateSuffixRow
-        mSuffix = New BELMEVEL.Masters.VoucherSuffix
-        mSuffix.SetParent(Me)
+        mSuffix = New BELMEVEL.Masters.VoucherSuffix(CType(Suffix, VoucherSuffixView))
         Return mSuffix
     End Function
 
     Public ReadOnly Property Suffix() As BELMEVEL.IVoucherSuffixView Implements BELMEVEL.IVoucherType.Suffix
         Get
-            Return mView.Suffix
+            If mSuffixView Is Nothing Then mSuffixView = New VoucherSuffixView(Me)
+            Return mSuffixView
         End Get
     End Property
     Public Function CreateRestartNoRow() As BELMEVEL.IVoucherRestartNumbering Implements BELMEVEL.IVoucherType.CreateRestartNoRow
-        mRestartNumbering = New VoucherRestartNumbering
-        mRestartNumbering.SetParent(Me)
+        mRestartNumbering = New VoucherRestartNumbering(CType(RestartNumbering, VoucherRestartNumberingView))
 
         Return mRestartNumbering
     End Function
 
     Public ReadOnly Property RestartNumbering() As BELMEVEL.IVoucherRestartNumberingView Implements BELMEVEL.IVoucherType.RestartNumbering
         Get
-            Return mView.RestartNumbering
+            If mRestartNumberingView Is Nothing Then mRestartNumberingView = New VoucherRestartNumberingView(Me)
+            Return mRestartNumberingView
         End Get
     End Property
     Public Function CreateClassRow() As BELMEVEL.IVoucherClass Implements BELMEVEL.IVoucherType.CreateClassRow
-        mVoucherClass = New VoucherClass
-        mVoucherClass.SetParent(Me)
+        mVoucherClass = New VoucherClass(CType(VoucherClass, VoucherClassView), CType(Nothing, DataRow))
         ' Unlike prefix, suffix, restart and POS rows, a class row goes into the child view
         ' immediately. It is then counted by HasVoucherClass and listed by ExistingClassIDs
         ' before any save.
-        View.DataView.ChildView.Add(mVoucherClass)
+        CType(VoucherClass, VoucherClassView).ChildList.Add(mVoucherClass)
         Return mVoucherClass
     End Function
 
     Public ReadOnly Property VoucherClass() As BELMEVEL.IVoucherClassView Implements BELMEVEL.IVoucherType.VoucherClass
         Get
-            Return mView.VoucherClass
+            If mVoucherClassView Is Nothing Then mVoucherClassView = New VoucherClassView(Me)
+            Return mVoucherClassView
         End Get
     End Property
 
     Public Function CreatePOSLedger() As BELMEVEL.IVoucherPOSLedger Implements IVoucherType.CreatePOSLedger
-        mPOSLedger = New BELMEVEL.Masters.VoucherPOSLedger
-        mPOSLedger.SetParent(Me)
+        mPOSLedger = New BELMEVEL.Masters.VoucherPOSLedger(CType(POSLedger, VoucherPOSLedgerView))
         Return mPOSLedger
     End Function
 
     Public ReadOnly Property POSLedger() As BELMEVEL.IVoucherPOSLedgerView Implements IVoucherType.POSLedger
         Get
-            Return Me.View.POSLedger
+            If mPOSLedgerView Is Nothing Then mPOSLedgerView = New VoucherPOSLedgerView(Me)
+            Return mPOSLedgerView
         End Get
     End Property
 
