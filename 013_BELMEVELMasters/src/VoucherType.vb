@@ -119,16 +119,16 @@ Imports Extension
             ' The trimmed name and the company id are joined with no separator. For example,
             ' "Sales " in company 3 gives "Sales3". VoucherTypeName must not be Nothing, or
             ' Trim fails.
-            Return Me.VoucherTypeName.Trim & CurrentCompanyId
+            Return Me.VoucherTypeName.Trim & Singleton.BELMEVELInstance.Company.Key
         End Get
     End Property
 
     Private Property AlterID() As Integer
         Get
-            Return Me.VoucherType_AlterID
+            Return Me.AlterIDm
         End Get
         Set(ByVal Value As Integer)
-            Me.VoucherType_AlterID = Value
+            Me.AlterIDm = Value
         End Set
     End Property
 
@@ -505,10 +505,9 @@ Imports Extension
         If ReservedName IsNot Nothing AndAlso VoucherTypeName.ToLower() = ReservedName.ToLower() Then
             Throw New BELMEVELResException("ReservedNameViolated")
         End If
-        ' The row is removed from the data view first and the view saved. Only then is master
-        ' info removed, so a failed save leaves that info in place.
-        Me.View.DataView.Delete(Me.Id)
-        Me.View.DataView.Save()
+        ' The row is removed through the view first. Only then is master info removed, so a
+        ' failed delete leaves that info in place.
+        ExecuteIDCommand(CommandOperation.DeleteByKey)
         AccessInfo.RemoveMasterInfo(Me.Name, Me.GetType())
         ' The interval is set before Start so the restarted timer uses it. The last-update
         ' time for this Id is recorded before the timer starts.
@@ -565,7 +564,7 @@ Imports Extension
     End Sub
 
     Private Function InternalSave() As Boolean
-        Me.mView.DataView.Save()
+        ExecuteIDCommand(If(LoadedFromView, CommandOperation.Update, CommandOperation.Add))
         Return True
     End Function
 #End Region
@@ -773,8 +772,8 @@ End Class
 
         ' Each row's XML is followed by a line feed. For example, two rows give
         ' "<a/>\n<b/>\n". An empty view returns "".
-        For Each mRow In MyBase.mRows
-            XMLString &= CType(mRow, BaseEntity).GetXML
+        For Each dr As DataRow In MyBase.DataTable.Rows : mRow = GetEntity(dr)
+            XMLString &= CType(mRow, IXML).GetXML
             XMLString &= vbLf
         Next
         Return XMLString
