@@ -442,10 +442,10 @@ Public Class StockItemAttribute
 
     End Sub
     ''' <summary>
-    ''' Save passes 0 to the base overload. SaveAs forwards newName unchanged.
+    ''' Save runs the base save. SaveAs forwards newName unchanged.
     ''' </summary>
     Public Overrides Sub Save()
-        MyBase.Save(0)
+        MyBase.Save()
     End Sub
     Public Sub SaveAs(ByVal newName As String) Implements IStockItemAttribute.SaveAs
         MyBase.SaveAs(newName)

@@ -81,7 +81,7 @@ Public Class StockItemSubstitute
             ' StockItemID is an Integer, so only digits are joined into the SQL. The query returns
             ' the substitutes recorded for that item.
             sSql = "SELECT ItID,ItSbItID FROM tblMFTrItemSubstituteItem  WHERE ItID = " & StockItemID
-            iDR = Me.StockItem.DataBase.GetDataReader(sSql)
+            iDR = New DataAccess().GetDataReader(sSql)
             ' When the reader is Nothing, no rows are read and the result is False.
             If Not iDR Is Nothing Then
                 With iDR

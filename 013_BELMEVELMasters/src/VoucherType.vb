@@ -830,7 +830,7 @@ End Class
     End Property
     ''' <summary>
     ''' This is an exact string match against this entry's own Name and then every entry in the
-    ''' view's ChildView. The check is not limited to this entry's children.
+    ''' view. The check is not limited to this entry's children.
     ''' </summary>
     Public Overloads Function Contains(ByVal name As String) As Boolean Implements IAliasAccountGroup.Contains
 
@@ -841,9 +841,9 @@ End Class
             Return True
         End If
 
-        For I = 0 To Me.View.ChildView.Count - 1
-            Child = Me.View.ChildView.Child(I)
-            If Child.Name = name Then
+        For I = 0 To Me.View.Count - 1
+            Child = Me.View.GetEntity(I)
+            If Child.Text = name Then
                 Return True
             End If
         Next
