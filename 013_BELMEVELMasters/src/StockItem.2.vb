@@ -297,13 +297,13 @@ Public Class StockItemValueList
             Dim ratevalue As Object = Me.GetFieldValue("Rate")
 
             ' Strings are trimmed before parsing. For example, " 12.50 " gives 12.50, while a
-            ' string that Util.IsValidDecimal rejects falls through and gives 0.
+            ' string that does not parse as a Decimal falls through and gives 0.
             If TypeOf ratevalue Is String Then
                 ratevalue = CType(ratevalue, String).Trim
-                If Util.IsValidDecimal(ratevalue) Then
+                If Decimal.TryParse(CStr(ratevalue), New Decimal) Then
                     Return Decimal.Parse(ratevalue)
                 End If
-            ElseIf (Not IsNull(ratevalue)) Then
+            ElseIf (ratevalue IsNot Nothing AndAlso Not IsDBNull(ratevalue)) Then
                 ' Any other value that is not null is cast directly. A non-numeric value here
                 ' throws an InvalidCastException.
                 Return CType(ratevalue, Decimal)
@@ -391,7 +391,7 @@ Public Class StockItemValueList
     Public Function Contains(ByVal applicableFrom As Date) As Boolean Implements IStockItemValueList.Contains
         ' A fresh view over the owner's rows is built on each call instead of using m_view.
         ' The owner must be a StockItem, or CType throws an InvalidCastException.
-        Dim m_stockitemvalueObj As New StockItemValueListView(CType(Me.Owner, StockItem))
+        Dim m_stockitemvalueObj As New StockItemValueListView(CType(m_view.Owner, StockItem))
         For Each rowView As DataRowView In m_stockitemvalueObj.DataView
             Dim onDateValue As Object = rowView(PPStockitemValueList2Const.ONDATE)
             ' Null dates are skipped. The comparison is on the full Date value, so midnight

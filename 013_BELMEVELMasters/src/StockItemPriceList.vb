@@ -150,18 +150,19 @@ Public Class StockItemPriceList
     'Name : CreatePriceListDetailsRow
     '********************************************************************************
     Public Function CreatePriceListDetailsRow() As IStockItemPriceListDetail Implements IStockItemPriceList.CreatePriceListDetailsRow
-        ' The new detail is bound to the detail view taken from Context, added to the rows of this
+        ' The new detail is bound to this price list's detail view, added to the rows of this
         ' price list's own view table, and returned for the caller to fill in.
         Dim newEntity As IStockItemPriceListDetail
         newEntity = New StockItemPriceListDetail(Me.StockItemPriceListDetail)
         Me.View.DataTable.Rows.Add(newEntity)
         Return newEntity
     End Function
+    Private mDetailView As StockItemPriceListDetailView
     Public ReadOnly Property StockItemPriceListDetail() As IStockItemPriceListDetailView Implements IStockItemPriceList.StockItemPriceListDetail
         Get
-            ' DirectCast throws InvalidCastException when the Context value is not an
-            ' IStockItemPriceListDetailView. Nothing passes through as Nothing.
-            Return DirectCast(Me.Context.StockItemPriceListDetail, IStockItemPriceListDetailView)
+            ' The price list's detail view is built on first use.
+            If mDetailView Is Nothing Then mDetailView = New StockItemPriceListDetailView(Me)
+            Return mDetailView
         End Get
     End Property
 #End Region
