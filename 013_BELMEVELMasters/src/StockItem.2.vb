@@ -343,33 +343,31 @@ Public Class StockItemValueList
     ''' <prog></prog>
 
     Public Overrides Sub Save(ByVal id As Integer)
-        ' Validation runs before anything is written. On failure, the DBException carries this
-        ' entity's event log.
+        ' Validation runs before anything is written. On failure, the exception carries this
+        ' entity's error messages.
         If Not IsValid() Then
-            Throw New DBException(Me.EventLog)
+            Throw Me.Exception
         End If
-        ' The base save runs before the insert is built, so its work comes first.
+        ' The base save runs before the row is written, so its work comes first.
         MyBase.Save(id)
         ' Requires m_view and its OwnerEntity to be set. An entity built without a view fails
         ' here, before any insert.
         logger.Debug(" Saving Stock Item Value List for stock item " & m_view.OwnerEntity.PrimaryKey)
-        Dim m_stockitemobj As New TableBuilder
         ' The id passed in becomes the owner column. It must be the owning stock item's ID,
         ' because the view matches rows on this same column.
-        m_stockitemobj.Columns.Add(PPEmployee2Const.OWNERID, id)
-        m_stockitemobj.Columns.Add(PPStockitemValueList2Const.ONDATE, Me.OnDate)
+        SetColumnValue(PPEmployee2Const.OWNERID, id)
+        SetColumnValue(PPStockitemValueList2Const.ONDATE, Me.OnDate)
         ' Rate has already been normalised by its getter, so an unset or unparseable rate is
         ' inserted as 0, not null.
-        m_stockitemobj.Columns.Add(PPStockitemValueList2Const.RATE, CType(Me.Rate, Object))
-        m_stockitemobj.Columns.Add(PPStockitemValueList2Const.PURCHASE, Me.Purchase)
+        SetColumnValue(PPStockitemValueList2Const.RATE, CType(Me.Rate, Object))
+        SetColumnValue(PPStockitemValueList2Const.PURCHASE, Me.Purchase)
         ' Each row is stamped with the current company's ID, which keeps value lists separate
         ' per company.
-        m_stockitemobj.Columns.Add(PPEmployee2Const.COMPANYID, CurrentCompany.ID)
+        SetColumnValue(PPEmployee2Const.COMPANYID, Singleton.BELMEVELInstance.Company.Key)
 
-        ' Each call issues an insert built from the columns above, and no existing row is
-        ' updated here. Saving the same entry twice therefore writes two rows.
-        Me.ExecInsertCommand(m_stockitemobj.GetSQLInsert(PPStockitemValueList2Const.sqlTable))
-        logger.Debug(" Stock Item Value List Saved on date " & Me.Number)
+        ' The view writes the row: a new entry is inserted, a loaded one updated.
+        m_view.UpdateBaseView(Me)
+        logger.Debug(" Stock Item Value List Saved on date " & Me.OnDate)
 
     End Sub
 
