@@ -666,7 +666,7 @@ Imports Extension
         ' For an unsaved type (Id 0) the query is skipped. Ds stays Nothing and the result is
         ' False.
         If Id <> 0 Then
-            Ds = Utilities.GetDataOLD("GetRelatedVoucherTypes", New SqlClient.SqlParameter("@VTypeId", Me.Id))
+            Ds = New DataSet : Ds.Tables.Add(New DBMisc().GetDataTableSQL("EXEC GetRelatedVoucherTypes @VTypeId = @p0", Me.Id))
         End If
         ' True when the first table returned by GetRelatedVoucherTypes has at least one row.
         If Ds IsNot Nothing AndAlso Ds.Tables(0).Rows.Count > 0 Then
