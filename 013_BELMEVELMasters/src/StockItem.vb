@@ -1379,15 +1379,17 @@ Imports TPPIAPI
 #Region "TraderExciseDetails"
     Public Function CreateTraderExciseDetailsRow() As IStockItemTraderExciseDetail _
    Implements IStockItem.CreateTraderExciseDetailsRow
-        ' The row comes from NewRow on the trader excise details table. The cast needs that
-        ' table's row type to implement IStockItemTraderExciseDetail.
-        Return CType(_Tables(myView.TableStockItemTraderExciseDetails).NewRow(), IStockItemTraderExciseDetail)
+        ' The row comes from NewRow on the trader excise details view's table.
+        Dim details As StockItemTraderExciseDetailView = CType(TraderExciseDetails, StockItemTraderExciseDetailView)
+        Return New StockItemTraderExciseDetail(details, details.CreateRow())
     End Function
     Private mTraderExciseDetail As IStockItemTraderExciseDetailView
     <DescriptionAttribute("StockItemTraderExciseDetails")> _
     Public ReadOnly Property TraderExciseDetails() As IStockItemTraderExciseDetailView _
     Implements IStockItem.TraderExciseDetails
         Get
+            If mTraderExciseDetail Is Nothing Then mTraderExciseDetail = New StockItemTraderExciseDetailView(Me)
+            Return mTraderExciseDetail
         End Get
     End Property
 #End Region
