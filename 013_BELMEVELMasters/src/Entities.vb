@@ -819,7 +819,7 @@ End Class
 End Class
 
 ''' <summary>
-''' Master view of item attributes. Its rows are turned into StockItem entities.
+''' Master view of item attributes. Its rows are turned into ItemAttribute entities.
 ''' </summary>
 <Serializable()> _
   Public Class ItemAttributeView
@@ -844,7 +844,7 @@ End Class
     Public Sub New(ByVal sFilter As String)
 
         ' The caller's filter string is passed through unchanged to the master view.
-        MyBase.New(Common.Views.MasterView, sFilter)
+        MyBase.New(Nothing, Nothing, sFilter)
 
     End Sub
 
@@ -881,9 +881,9 @@ End Class
 
     Protected Overrides Function GetEntityFromDataRow(ByVal row As DataRow) As BELMEVEL.IBaseEntity
 
-        ' Create an Item Type object using the DataRow
+        ' Create an item attribute using the DataRow
         ' object passed here
-        Return New StockItem(Me, row)
+        Return New ItemAttribute(Me, row)
 
     End Function
 #End Region
