@@ -297,13 +297,13 @@ Public Class StockItemValueList
             Dim ratevalue As Object = Me.GetFieldValue("Rate")
 
             ' Strings are trimmed before parsing. For example, " 12.50 " gives 12.50, while a
-            ' string that Util.IsValidDecimal rejects falls through and gives 0.
+            ' string that does not parse as a Decimal falls through and gives 0.
             If TypeOf ratevalue Is String Then
                 ratevalue = CType(ratevalue, String).Trim
-                If Util.IsValidDecimal(ratevalue) Then
+                If Decimal.TryParse(CStr(ratevalue), New Decimal) Then
                     Return Decimal.Parse(ratevalue)
                 End If
-            ElseIf (Not IsNull(ratevalue)) Then
+            ElseIf (ratevalue IsNot Nothing AndAlso Not IsDBNull(ratevalue)) Then
                 ' Any other value that is not null is cast directly. A non-numeric value here
                 ' throws an InvalidCastException.
                 Return CType(ratevalue, Decimal)
@@ -343,33 +343,31 @@ Public Class StockItemValueList
     ''' <prog></prog>
 
     Public Overrides Sub Save(ByVal id As Integer)
-        ' Validation runs before anything is written. On failure, the DBException carries this
-        ' entity's event log.
+        ' Validation runs before anything is written. On failure, the exception carries this
+        ' entity's error messages.
         If Not IsValid() Then
-            Throw New DBException(Me.EventLog)
+            Throw Me.Exception
         End If
-        ' The base save runs before the insert is built, so its work comes first.
+        ' The base save runs before the row is written, so its work comes first.
         MyBase.Save(id)
         ' Requires m_view and its OwnerEntity to be set. An entity built without a view fails
         ' here, before any insert.
         logger.Debug(" Saving Stock Item Value List for stock item " & m_view.OwnerEntity.PrimaryKey)
-        Dim m_stockitemobj As New TableBuilder
         ' The id passed in becomes the owner column. It must be the owning stock item's ID,
         ' because the view matches rows on this same column.
-        m_stockitemobj.Columns.Add(PPEmployee2Const.OWNERID, id)
-        m_stockitemobj.Columns.Add(PPStockitemValueList2Const.ONDATE, Me.OnDate)
+        SetColumnValue(PPEmployee2Const.OWNERID, id)
+        SetColumnValue(PPStockitemValueList2Const.ONDATE, Me.OnDate)
         ' Rate has already been normalised by its getter, so an unset or unparseable rate is
         ' inserted as 0, not null.
-        m_stockitemobj.Columns.Add(PPStockitemValueList2Const.RATE, CType(Me.Rate, Object))
-        m_stockitemobj.Columns.Add(PPStockitemValueList2Const.PURCHASE, Me.Purchase)
+        SetColumnValue(PPStockitemValueList2Const.RATE, CType(Me.Rate, Object))
+        SetColumnValue(PPStockitemValueList2Const.PURCHASE, Me.Purchase)
         ' Each row is stamped with the current company's ID, which keeps value lists separate
         ' per company.
-        m_stockitemobj.Columns.Add(PPEmployee2Const.COMPANYID, CurrentCompany.ID)
+        SetColumnValue(PPEmployee2Const.COMPANYID, Singleton.BELMEVELInstance.Company.Key)
 
-        ' Each call issues an insert built from the columns above, and no existing row is
-        ' updated here. Saving the same entry twice therefore writes two rows.
-        Me.ExecInsertCommand(m_stockitemobj.GetSQLInsert(PPStockitemValueList2Const.sqlTable))
-        logger.Debug(" Stock Item Value List Saved on date " & Me.Number)
+        ' The view writes the row: a new entry is inserted, a loaded one updated.
+        m_view.UpdateBaseView(Me)
+        logger.Debug(" Stock Item Value List Saved on date " & Me.OnDate)
 
     End Sub
 
@@ -391,7 +389,7 @@ Public Class StockItemValueList
     Public Function Contains(ByVal applicableFrom As Date) As Boolean Implements IStockItemValueList.Contains
         ' A fresh view over the owner's rows is built on each call instead of using m_view.
         ' The owner must be a StockItem, or CType throws an InvalidCastException.
-        Dim m_stockitemvalueObj As New StockItemValueListView(CType(Me.Owner, StockItem))
+        Dim m_stockitemvalueObj As New StockItemValueListView(CType(m_view.Owner, StockItem))
         For Each rowView As DataRowView In m_stockitemvalueObj.DataView
             Dim onDateValue As Object = rowView(PPStockitemValueList2Const.ONDATE)
             ' Null dates are skipped. The comparison is on the full Date value, so midnight

@@ -41,6 +41,9 @@ Imports Extension
     Private mRestartNumbering As VoucherRestartNumbering
     Private mVoucherClass As VoucherClass
     Private mPOSLedger As VoucherPOSLedger
+    ''' <summary>The type's child views, built on first use.</summary>
+    Private mPrefixView As VoucherPrefixView, mSuffixView As VoucherSuffixView, mRestartNumberingView As VoucherRestartNumberingView
+    Private mVoucherClassView As VoucherClassView, mPOSLedgerView As VoucherPOSLedgerView
 
     Private mAsMfgJrnl As Boolean
     Private mNumberingTypeID As BELMEVEL.eNumberingType
@@ -116,16 +119,16 @@ Imports Extension
             ' The trimmed name and the company id are joined with no separator. For example,
             ' "Sales " in company 3 gives "Sales3". VoucherTypeName must not be Nothing, or
             ' Trim fails.
-            Return Me.VoucherTypeName.Trim & CurrentCompanyId
+            Return Me.VoucherTypeName.Trim & Singleton.BELMEVELInstance.Company.Key
         End Get
     End Property
 
     Private Property AlterID() As Integer
         Get
-            Return Me.VoucherType_AlterID
+            Return Me.AlterIDm
         End Get
         Set(ByVal Value As Integer)
-            Me.VoucherType_AlterID = Value
+            Me.AlterIDm = Value
         End Set
     End Property
 
@@ -381,9 +384,9 @@ Imports Extension
     End Property
     Public ReadOnly Property HasVoucherClass() As Boolean
         Get
-            ' This reads mView directly, so it needs a view-backed instance. It is True as
+            ' It is True as
             ' soon as CreateClassRow has added a child, even before saving.
-            Return 0 < Me.mView.ChildView.Count
+            Return 0 < CType(Me.VoucherClass, VoucherClassView).ChildList.Count
         End Get
     End Property
     ''' <summary>
@@ -414,7 +417,7 @@ Imports Extension
     ''' </summary>
     Private Sub VClassID()
         Me.VClassIDs = String.Empty
-        For Each VoucherClass As VoucherClass In Me.View.ChildView
+        For Each VoucherClass As VoucherClass In CType(Me.VoucherClass, VoucherClassView).ChildList
             Me.VClassIDs &= VoucherClass.VoucherClassID & ","
         Next
     End Sub
@@ -502,10 +505,9 @@ Imports Extension
         If ReservedName IsNot Nothing AndAlso VoucherTypeName.ToLower() = ReservedName.ToLower() Then
             Throw New BELMEVELResException("ReservedNameViolated")
         End If
-        ' The row is removed from the data view first and the view saved. Only then is master
-        ' info removed, so a failed save leaves that info in place.
-        Me.View.DataView.Delete(Me.Id)
-        Me.View.DataView.Save()
+        ' The row is removed through the view first. Only then is master info removed, so a
+        ' failed delete leaves that info in place.
+        ExecuteIDCommand(CommandOperation.DeleteByKey)
         AccessInfo.RemoveMasterInfo(Me.Name, Me.GetType())
         ' The interval is set before Start so the restarted timer uses it. The last-update
         ' time for this Id is recorded before the timer starts.
@@ -562,7 +564,7 @@ Imports Extension
     End Sub
 
     Private Function InternalSave() As Boolean
-        Me.mView.DataView.Save()
+        ExecuteIDCommand(If(LoadedFromView, CommandOperation.Update, CommandOperation.Add))
         Return True
     End Function
 #End Region
@@ -577,65 +579,65 @@ Imports Extension
     ''' stays in the field. The new row is parented to this type but not added to any view.
     ''' </summary>
     Public Function CreatePrefixRow() As BELMEVEL.IVoucherPrefix Implements BELMEVEL.IVoucherType.CreatePrefixRow
-        mPrefix = New BELMEVEL.Masters.VoucherPrefix
-        mPrefix.SetParent(Me)
+        mPrefix = New BELMEVEL.Masters.VoucherPrefix(CType(Prefix, VoucherPrefixView))
 
 
         Return mPrefix
     End Function
     Public ReadOnly Property Prefix() As BELMEVEL.IVoucherPrefixView Implements BELMEVEL.IVoucherType.Prefix
         Get
-            Return mView.Prefix
+            If mPrefixView Is Nothing Then mPrefixView = New VoucherPrefixView(Me)
+            Return mPrefixView
         End Get
     End Property
     Public Function CreateSuffixRow() As BELMEVEL.IVoucherSuffix Implements BELMEVEL.IVoucherType.CreateSuffixRow
-        mSuffix = New BELMEVEL.Masters.VoucherSuffix
-        mSuffix.SetParent(Me)
+        mSuffix = New BELMEVEL.Masters.VoucherSuffix(CType(Suffix, VoucherSuffixView))
         Return mSuffix
     End Function
 
     Public ReadOnly Property Suffix() As BELMEVEL.IVoucherSuffixView Implements BELMEVEL.IVoucherType.Suffix
         Get
-            Return mView.Suffix
+            If mSuffixView Is Nothing Then mSuffixView = New VoucherSuffixView(Me)
+            Return mSuffixView
         End Get
     End Property
     Public Function CreateRestartNoRow() As BELMEVEL.IVoucherRestartNumbering Implements BELMEVEL.IVoucherType.CreateRestartNoRow
-        mRestartNumbering = New VoucherRestartNumbering
-        mRestartNumbering.SetParent(Me)
+        mRestartNumbering = New VoucherRestartNumbering(CType(RestartNumbering, VoucherRestartNumberingView))
 
         Return mRestartNumbering
     End Function
 
     Public ReadOnly Property RestartNumbering() As BELMEVEL.IVoucherRestartNumberingView Implements BELMEVEL.IVoucherType.RestartNumbering
         Get
-            Return mView.RestartNumbering
+            If mRestartNumberingView Is Nothing Then mRestartNumberingView = New VoucherRestartNumberingView(Me)
+            Return mRestartNumberingView
         End Get
     End Property
     Public Function CreateClassRow() As BELMEVEL.IVoucherClass Implements BELMEVEL.IVoucherType.CreateClassRow
-        mVoucherClass = New VoucherClass
-        mVoucherClass.SetParent(Me)
+        mVoucherClass = New VoucherClass(CType(VoucherClass, VoucherClassView), CType(Nothing, DataRow))
         ' Unlike prefix, suffix, restart and POS rows, a class row goes into the child view
         ' immediately. It is then counted by HasVoucherClass and listed by ExistingClassIDs
         ' before any save.
-        View.DataView.ChildView.Add(mVoucherClass)
+        CType(VoucherClass, VoucherClassView).ChildList.Add(mVoucherClass)
         Return mVoucherClass
     End Function
 
     Public ReadOnly Property VoucherClass() As BELMEVEL.IVoucherClassView Implements BELMEVEL.IVoucherType.VoucherClass
         Get
-            Return mView.VoucherClass
+            If mVoucherClassView Is Nothing Then mVoucherClassView = New VoucherClassView(Me)
+            Return mVoucherClassView
         End Get
     End Property
 
     Public Function CreatePOSLedger() As BELMEVEL.IVoucherPOSLedger Implements IVoucherType.CreatePOSLedger
-        mPOSLedger = New BELMEVEL.Masters.VoucherPOSLedger
-        mPOSLedger.SetParent(Me)
+        mPOSLedger = New BELMEVEL.Masters.VoucherPOSLedger(CType(POSLedger, VoucherPOSLedgerView))
         Return mPOSLedger
     End Function
 
     Public ReadOnly Property POSLedger() As BELMEVEL.IVoucherPOSLedgerView Implements IVoucherType.POSLedger
         Get
-            Return Me.View.POSLedger
+            If mPOSLedgerView Is Nothing Then mPOSLedgerView = New VoucherPOSLedgerView(Me)
+            Return mPOSLedgerView
         End Get
     End Property
 
@@ -664,7 +666,7 @@ Imports Extension
         ' For an unsaved type (Id 0) the query is skipped. Ds stays Nothing and the result is
         ' False.
         If Id <> 0 Then
-            Ds = Utilities.GetDataOLD("GetRelatedVoucherTypes", New SqlClient.SqlParameter("@VTypeId", Me.Id))
+            Ds = New DataSet : Ds.Tables.Add(New DBMisc().GetDataTableSQL("EXEC GetRelatedVoucherTypes @VTypeId = @p0", Me.Id))
         End If
         ' True when the first table returned by GetRelatedVoucherTypes has at least one row.
         If Ds IsNot Nothing AndAlso Ds.Tables(0).Rows.Count > 0 Then
@@ -770,8 +772,8 @@ End Class
 
         ' Each row's XML is followed by a line feed. For example, two rows give
         ' "<a/>\n<b/>\n". An empty view returns "".
-        For Each mRow In MyBase.mRows
-            XMLString &= CType(mRow, BaseEntity).GetXML
+        For Each dr As DataRow In MyBase.DataTable.Rows : mRow = GetEntity(dr)
+            XMLString &= CType(mRow, IXML).GetXML
             XMLString &= vbLf
         Next
         Return XMLString
@@ -828,7 +830,7 @@ End Class
     End Property
     ''' <summary>
     ''' This is an exact string match against this entry's own Name and then every entry in the
-    ''' view's ChildView. The check is not limited to this entry's children.
+    ''' view. The check is not limited to this entry's children.
     ''' </summary>
     Public Overloads Function Contains(ByVal name As String) As Boolean Implements IAliasAccountGroup.Contains
 
@@ -839,9 +841,9 @@ End Class
             Return True
         End If
 
-        For I = 0 To Me.View.ChildView.Count - 1
-            Child = Me.View.ChildView.Child(I)
-            If Child.Name = name Then
+        For I = 0 To Me.View.Count - 1
+            Child = Me.View.GetEntity(I)
+            If Child.Text = name Then
                 Return True
             End If
         Next
