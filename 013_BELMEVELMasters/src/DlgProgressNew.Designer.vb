@@ -15,6 +15,8 @@ Partial Class DlgProgressNew
     Public WithEvents lblTitle As System.Windows.Forms.Label
     Public WithEvents pbc1 As DevExpress.XtraEditors.ProgressBarControl
     Public WithEvents Timer1 As System.Windows.Forms.Timer
+    Public WithEvents lblMsg As System.Windows.Forms.Label
+    Public WithEvents lblElapsed As System.Windows.Forms.Label
 
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     'Required by the Windows Form Designer
@@ -32,6 +34,8 @@ Partial Class DlgProgressNew
         Me.pbc1 = New DevExpress.XtraEditors.ProgressBarControl
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.PictureBox1 = New System.Windows.Forms.PictureBox
+        Me.lblMsg = New System.Windows.Forms.Label
+        Me.lblElapsed = New System.Windows.Forms.Label
         CType(Me.pbc1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -76,6 +80,20 @@ Partial Class DlgProgressNew
         Me.PictureBox1.TabIndex = 4
         Me.PictureBox1.TabStop = False
         '
+        'lblMsg
+        '
+        Me.lblMsg.Location = New System.Drawing.Point(8, 110)
+        Me.lblMsg.Name = "lblMsg"
+        Me.lblMsg.Size = New System.Drawing.Size(200, 18)
+        Me.lblMsg.TextAlign = System.Drawing.ContentAlignment.TopLeft
+        '
+        'lblElapsed
+        '
+        Me.lblElapsed.Location = New System.Drawing.Point(208, 110)
+        Me.lblElapsed.Name = "lblElapsed"
+        Me.lblElapsed.Size = New System.Drawing.Size(80, 18)
+        Me.lblElapsed.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
         'DlgProgressNew
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
@@ -85,6 +103,8 @@ Partial Class DlgProgressNew
         Me.Controls.Add(Me.lblTitle)
         Me.Controls.Add(Me.pbc1)
         Me.Controls.Add(Me.PictureBox1)
+        Me.Controls.Add(Me.lblMsg)
+        Me.Controls.Add(Me.lblElapsed)
         Me.Name = "DlgProgressNew"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "TaxPro++ Processing..."
