@@ -83,7 +83,7 @@ Partial Public Class frmAddress
 
 
            ' A null or DBNull selection is ignored and the current record stays in place.
-           If Utility.IsNotDBNull(detail) Then
+           If detail IsNot Nothing Then
 
                'try to load the ledger to the view from the database
                If detail.Load Then
@@ -262,11 +262,11 @@ Partial Public Class frmAddress
        End Function
 
        ''' <summary>
-       ''' A Save As is attempted only when newName passes Utility.IsNotDBNull. Either way, unless
+       ''' A Save As is attempted only when newName is set. Either way, unless
        ''' SaveAs itself returns False, the form resets to a new record and True is returned.
        ''' </summary>
        Private Function InternalSaveAs(ByVal newName As String) As Boolean
-           If Utility.IsNotDBNull(newName) Then
+           If newName IsNot Nothing Then
                ' do the save as
                If Not Me.Address.SaveAs(newName) Then
                    Return False
