@@ -32,6 +32,8 @@ Public Class frmPOSDetails
     End Enum
 
     Private vt As IVoucherType
+    Private PurchaseAccountingMethod As Object
+    Private PosMethod As Object
 
     ''' <summary>
     ''' Both add and alter go through the same accept handler. SalesMethod and PosMethod are copied
