@@ -80,6 +80,12 @@ Public NotInheritable Class BELMEVELException : Inherits ApplicationException
 
     End Sub
 
+    ''' <summary>An exception named by its error text (e.g. "ReservedNameViolated"), kept as ErrorString and Message.</summary>
+    Public Sub New(ByVal errorString As String)
+        MyBase.New(errorString)
+        mErrorString = errorString
+    End Sub
+
 #End Region
 
 #Region "Class Interface-Exposed Members"

@@ -34,7 +34,7 @@ Partial Public Class ItemAttribute
 
         ' The DataRow indexer throws ArgumentException if the row has no ItemAttributeID
         ' column. The value reaches Load as Object, with no conversion here.
-        Load(row("ItemAttributeID"))
+        LoadSingleRowFromDatabase(row("ItemAttributeID"))
     End Sub
 
     ''' <summary>

@@ -471,7 +471,7 @@ Imports Extension
             ' ParentVoucherType must be a non-null VoucherTypes, or reading its Name fails. An
             ' empty ReservedName never triggers this.
             If ReservedName IsNot Nothing AndAlso VoucherTypeName.ToLower() = ReservedName.ToLower() AndAlso DirectCast(ParentVoucherType, VoucherTypes).Name <> "LinkedVoucherType" AndAlso ReservedName <> "" Then
-                Throw New BELMEVELResException("ReservedNameViolated")
+                Throw New BELMEVELException("ReservedNameViolated")
             End If
             If InternalSave() Then
                 ' Master info is updated only after InternalSave returns True, so the cached
@@ -503,7 +503,7 @@ Imports Extension
         ' ReservedName, ignoring case, is refused. A Nothing ReservedName puts no limit on
         ' deleting. Permissions are demanded before this check.
         If ReservedName IsNot Nothing AndAlso VoucherTypeName.ToLower() = ReservedName.ToLower() Then
-            Throw New BELMEVELResException("ReservedNameViolated")
+            Throw New BELMEVELException("ReservedNameViolated")
         End If
         ' The row is removed through the view first. Only then is master info removed, so a
         ' failed delete leaves that info in place.
