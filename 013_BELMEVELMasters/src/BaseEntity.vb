@@ -270,6 +270,13 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
         MasterTransaction.EndScope()
     End Sub
 
+    ''' <summary>The record a column refers to: the entity stored there by SetFieldValue when it is of the asked type, else Nothing.</summary>
+    Protected Function GetOnDemandFieldValue(ByVal column As String, ByVal entityType As Type) As Object
+        Dim value As Object = GetColumnValue(column)
+        If value IsNot Nothing AndAlso entityType.IsInstanceOfType(value) Then Return value
+        Return Nothing
+    End Function
+
     Protected Function FieldValue(ByVal column As String) As Object
         Return GetColumnValue(column)
     End Function
