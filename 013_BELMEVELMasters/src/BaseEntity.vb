@@ -323,6 +323,19 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
         End Set
     End Property
 
+    ''' <summary>The outcome of the record's last check, as the record keeps it.</summary>
+    Public Property Valid() As Boolean
+
+    ''' <summary>What the record's last check reported (Nothing when cleared).</summary>
+    Public Property LastValidationReport() As Object
+
+    ''' <summary>The error messages of the record's last check, one a line.</summary>
+    Public ReadOnly Property BrokenRuleDescriptions() As String
+        Get
+            Return String.Join(Environment.NewLine, ErrorMessages.ToArray().Select(Function(m) CStr(m)))
+        End Get
+    End Property
+
 #End Region
 
 #Region "Property With Definition"

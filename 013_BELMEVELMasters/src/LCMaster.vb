@@ -120,23 +120,23 @@ Public Class LCMaster
     End Property
 
     ''' <summary>
-    ''' The LC id is the base Key. This is the value used in every child view filter below.
+    ''' The LC id is the base PrimaryKey. This is the value used in every child view filter below.
     ''' </summary>
     Private Property LCMasterID() As Integer
         Get
-            Return Me.Key
+            Return Me.PrimaryKey
         End Get
         Set(ByVal Value As Integer)
-            Me.Key = Value
+            Me.SetColumnValue(m_view.PrimaryKeyFieldName, Value)
         End Set
     End Property
 
     ''' <summary>
-    ''' The remote id is the base EntityIDText, used by GetByRemoteID lookups.
+    ''' The remote id is the base RemoteID, used by GetByRemoteID lookups.
     ''' </summary>
     Public ReadOnly Property RemoteID() As String Implements ILCMaster.RemoteID
         Get
-            Return Me.EntityIDText
+            Return MyBase.RemoteID
         End Get
     End Property
 
