@@ -298,15 +298,16 @@ Public Class LCMaster
 
     Public ReadOnly Property [Alias]() As IAliasLCMasterView Implements ILCMaster.Alias
         Get
-            ' Each child view is filtered on "LCID=" plus this master's Key. All four child
-            ' views share this filter. Each read calls CreateView again.
-            Return Me.CreateView("LCID=", Me.LCMasterID.ToString(), GetType(IAliasLCMasterView))
+            ' Each child view holds the rows whose LCID is this master's key. Each read builds
+            ' the view again.
+            Return New AliasLCMasterView(Me)
         End Get
     End Property
 
     Public Function CreateAliasRow() As IAliasLCMaster Implements ILCMaster.CreateAliasRow
         ' Reads Alias, so a view is created first and the new row comes from that view.
-        Return CType(Me.[Alias].GetNewEntity, IAliasLCMaster)
+        Dim view As AliasLCMasterView = CType(Me.[Alias], AliasLCMasterView)
+        Return New AliasLCMaster(view, view.CreateRow())
     End Function
 
 
@@ -340,7 +341,7 @@ Public Class LCMaster
 
     Public ReadOnly Property MaterialReceivingDetails() As ILCMaterialReceivingDetailsView Implements ILCMaster.MaterialReceivingDetails
         Get
-            Return Me.CreateView("LCID=", Me.LCMasterID.ToString(), GetType(ILCMaterialReceivingDetailsView))
+            Return New LCMaterialReceivingDetailsView(Me)
         End Get
     End Property
 
@@ -349,7 +350,8 @@ Public Class LCMaster
     ''' master's LCID filter.
     ''' </summary>
     Public Function CreateMaterialReceivingDetailsRow() As ILCMaterialReceivingDetails Implements ILCMaster.CreateMaterialReceivingDetailsRow
-        Return CType(Me.MaterialReceivingDetails.GetNewEntity, ILCMaterialReceivingDetails)
+        Dim view As LCMaterialReceivingDetailsView = CType(Me.MaterialReceivingDetails, LCMaterialReceivingDetailsView)
+        Return New LCMaterialReceivingDetails(view, view.CreateRow())
     End Function
 
     Public ReadOnly Property TransactionDetails() As ILCTransactionDetailsView Implements ILCMaster.TransactionDetails
@@ -440,7 +442,7 @@ Public Class LCMasterView
 #Region " Public methods "
 
     Public Function CreateLCMaster() As ILCMaster Implements ILCMasterView.CreateLCMaster
-        Return CType(MyBase.GetNewEntity, ILCMaster)
+        Return CType(MyBase.CreateEntity(), ILCMaster)
     End Function
 
     ''' <summary>
@@ -930,7 +932,7 @@ Public Class LCMaterialReceivingDetailsView
     End Function
 
     Protected Overrides Function GetViewQuery() As String
-        Return Me.ViewQuery
+        Return MyBase.GetViewQuery()
     End Function
 
 #End Region
