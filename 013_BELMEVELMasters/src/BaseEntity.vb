@@ -270,6 +270,13 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
         MasterTransaction.EndScope()
     End Sub
 
+    ''' <summary>The record a column refers to: the entity stored there by SetFieldValue when it is of the asked type, else Nothing.</summary>
+    Protected Function GetOnDemandFieldValue(ByVal column As String, ByVal entityType As Type) As Object
+        Dim value As Object = GetColumnValue(column)
+        If value IsNot Nothing AndAlso entityType.IsInstanceOfType(value) Then Return value
+        Return Nothing
+    End Function
+
     Protected Function FieldValue(ByVal column As String) As Object
         Return GetColumnValue(column)
     End Function
@@ -314,6 +321,19 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
         Set(ByVal Value As System.Collections.ArrayList)
             mErrorMessages = Value
         End Set
+    End Property
+
+    ''' <summary>The outcome of the record's last check, as the record keeps it.</summary>
+    Public Property Valid() As Boolean
+
+    ''' <summary>What the record's last check reported (Nothing when cleared).</summary>
+    Public Property LastValidationReport() As Object
+
+    ''' <summary>The error messages of the record's last check, one a line.</summary>
+    Public ReadOnly Property BrokenRuleDescriptions() As String
+        Get
+            Return String.Join(Environment.NewLine, ErrorMessages.ToArray().Select(Function(m) CStr(m)))
+        End Get
     End Property
 
 #End Region
