@@ -191,7 +191,7 @@ Partial Class SetupAssistant
         Me.pnlFill.Controls.Add(Me.lblPageTitle)
         Me.pnlFill.Location = New System.Drawing.Point(118, 74)
         Me.pnlFill.Name = "pnlFill"
-        Me.pnlFill.Size = New System.Drawing.Size(496, 296)
+        Me.pnlFill.Size = New System.Drawing.Size(640, 500)
         Me.pnlFill.TabIndex = 11
         '
         'lblPageTitle
@@ -210,7 +210,7 @@ Partial Class SetupAssistant
         '
         'SetupAssistant
         '
-        Me.ClientSize = New System.Drawing.Size(620, 410)
+        Me.ClientSize = New System.Drawing.Size(770, 610)
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.pnlFill)
         Me.Controls.Add(Me.GradientPanel1)

@@ -447,6 +447,7 @@ Partial Class frmPage2
         Me.chkUseIndianVAT.Appearance.TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
         Me.chkUseIndianVAT.CheckValue = CType(1, Byte)
         Me.chkUseIndianVAT.Location = New System.Drawing.Point(0, -2)
+        Me.chkUseIndianVAT.Dock = System.Windows.Forms.DockStyle.Top
         Me.chkUseIndianVAT.Name = "chkUseIndianVAT"
         Me.chkUseIndianVAT.Properties.Appearance.Options.UseTextOptions = True
         Me.chkUseIndianVAT.Properties.Appearance.TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
@@ -477,28 +478,28 @@ Partial Class frmPage2
         'TableLayoutPanel1
         '
         resources.ApplyResources(Me.TableLayoutPanel1, "TableLayoutPanel1")
-        Me.TableLayoutPanel1.Controls.Add(Me.Label5, 2, 7)
-        Me.TableLayoutPanel1.Controls.Add(Me.Label8, 2, 9)
-        Me.TableLayoutPanel1.Controls.Add(Me.Label9, 2, 12)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label5, 1, 5)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label8, 1, 6)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label9, 1, 8)
         Me.TableLayoutPanel1.Controls.Add(Me.Label1, 1, 18)
-        Me.TableLayoutPanel1.Controls.Add(Me.Label6, 2, 5)
-        Me.TableLayoutPanel1.Controls.Add(Me.Label7, 2, 4)
-        Me.TableLayoutPanel1.Controls.Add(Me.lblState, 2, 3)
-        Me.TableLayoutPanel1.Controls.Add(Me.lblPincode, 0, 3)
-        Me.TableLayoutPanel1.Controls.Add(Me.txtPincode, 0, 4)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label6, 1, 4)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label7, 1, 3)
+        Me.TableLayoutPanel1.Controls.Add(Me.lblState, 0, 2)
+        Me.TableLayoutPanel1.Controls.Add(Me.lblPincode, 0, 11)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtPincode, 0, 12)
         Me.TableLayoutPanel1.Controls.Add(Me.AutoLabel4, 2, 1)
-        Me.TableLayoutPanel1.Controls.Add(Me.lblSTNumber, 2, 14)
+        Me.TableLayoutPanel1.Controls.Add(Me.lblSTNumber, 1, 13)
         Me.TableLayoutPanel1.Controls.Add(Me.Label2, 0, 9)
         Me.TableLayoutPanel1.Controls.Add(Me.txtVATTINComposition, 0, 10)
         Me.TableLayoutPanel1.Controls.Add(Me.lblVATTINComposition, 0, 8)
         Me.TableLayoutPanel1.Controls.Add(Me.txtMailingAddress2, 0, 7)
         Me.TableLayoutPanel1.Controls.Add(Me.Label11, 0, 5)
         Me.TableLayoutPanel1.Controls.Add(Me.Label3, 0, 6)
-        Me.TableLayoutPanel1.Controls.Add(Me.lblCSTNo, 2, 13)
+        Me.TableLayoutPanel1.Controls.Add(Me.lblCSTNo, 1, 11)
         Me.TableLayoutPanel1.Controls.Add(Me.dtApplicableFrom, 2, 2)
         Me.TableLayoutPanel1.Controls.Add(Me.Label4, 0, 0)
         Me.TableLayoutPanel1.Controls.Add(Me.txtCompanyName, 0, 1)
-        Me.TableLayoutPanel1.Controls.Add(Me.AutoLabel3, 2, 2)
+        Me.TableLayoutPanel1.Controls.Add(Me.AutoLabel3, 1, 0)
         Me.TableLayoutPanel1.Controls.Add(Me.cboStateCode, 0, 3)
         Me.TableLayoutPanel1.Controls.Add(Me.cboCountry, 2, 3)
         Me.TableLayoutPanel1.Controls.Add(Me.txtCity, 2, 4)
