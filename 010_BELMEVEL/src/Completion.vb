@@ -27,8 +27,10 @@ Public Class Completion
     Public Function GenerateSummary(ByVal pages As Hashtable) As String
         Dim sb As New System.Text.StringBuilder
         If pages IsNot Nothing Then
-            For Each entry As DictionaryEntry In pages
-                sb.AppendLine(CStr(entry.Key) & ": " & CStr(entry.Value))
+            Dim keys As New ArrayList(pages.Keys)
+            keys.Sort()
+            For Each key As Object In keys
+                sb.AppendLine(CStr(key) & ": " & CStr(pages(key)))
             Next
         End If
         Return sb.ToString()

@@ -225,6 +225,16 @@ Friend Class SetupAssistant
 
                 Me.ButtonNext.Text = "Finish"
 
+                PageCollection = New Hashtable
+                With magSAPage.FeaturesT()
+                    PageCollection("Company name") = .Name
+                    PageCollection("City") = .City
+                    PageCollection("Books beginning from") = .BooksBeginningFrom.ToShortDateString()
+                    PageCollection("Financial year") = .FinancialYearFrom.ToShortDateString() & " - " & .FinancialYearTo.ToShortDateString()
+                    PageCollection("Multiple fiscal periods") = .UseFiscalYear
+                    PageCollection("FBT") = .EnableFBT
+                    PageCollection("TCS") = .IsTCSApplicable
+                End With
                 ol.SummaryString = ol.GenerateSummary(PageCollection)
                 FeatureSet = magSAPage.FeaturesT()
                 SaveSTDetails = magSAPage.serviceTax()
