@@ -1,6 +1,5 @@
 Imports System.IO
 Imports System.Reflection
-Imports System.Data.SqlClient
 Imports BELMEVEL
 Imports BELMEVEL.UI
 
@@ -8,65 +7,21 @@ Imports BELMEVEL.UI
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Starts the database stand-in on its own port with a fresh data folder, creates the company
-''' database HomeCo from the program's schema script (Database/Company.sql) with two vouchers
-''' and an accounting period, and makes it the session's company.
+''' The database stand-in (StandIn) with the company database HomeCo made from the program's
+''' schema script (Database/Company.sql), two vouchers and an accounting period, made the
+''' session's company.
 ''' </summary>
 Public Class CompanyDatabaseFixture
-    Implements IDisposable
-
-    Public ReadOnly Port As Integer = FreePort()
-    Public ReadOnly DataFolder As String = Path.Combine(Path.GetTempPath(), "program-tests-sql-" & Guid.NewGuid().ToString("N"))
+    Inherits StandIn
 
     Public Sub New()
-        Dim root As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-        While Not File.Exists(Path.Combine(root.FullName, "stubs", "SqlServer", "start.sh"))
-            root = root.Parent
-        End While
-        Dim psi As New ProcessStartInfo("bash", """" & Path.Combine(root.FullName, "stubs", "SqlServer", "start.sh") & """ " & Port & " """ & DataFolder & """") With {.UseShellExecute = False}
-        Using p As Process = Process.Start(psi)
-            p.WaitForExit()
-        End Using
-        Environment.SetEnvironmentVariable("TPP_SQL_SERVER", "127.0.0.1," & Port)
-        Dim cs As String = "Data Source=127.0.0.1," & Port & ";User ID=sa;Password=;Initial Catalog="
-        Using cn As New SqlConnection(cs & "master")
-            cn.Open()
-            Call New SqlCommand("CREATE DATABASE HomeCo", cn).ExecuteNonQuery()
-        End Using
-        Using cn As New SqlConnection(cs & "HomeCo")
-            cn.Open()
-            Dim script As String = File.ReadAllText(Path.Combine(root.FullName, "010_BELMEVEL", "src", "Database", "Company.sql"))
-            For Each batch As String In Text.RegularExpressions.Regex.Split(script, "^\s*GO\s*$", Text.RegularExpressions.RegexOptions.Multiline Or Text.RegularExpressions.RegexOptions.IgnoreCase)
-                If batch.Trim.Length > 0 Then Call New SqlCommand(batch, cn).ExecuteNonQuery()
-            Next
-            Call New SqlCommand("INSERT INTO tblAccountingPeriods (FiscalPeriodID, FiscalPeriod) VALUES (1, '2026-2027')", cn).ExecuteNonQuery()
-            Call New SqlCommand("INSERT INTO Vouchers (EntityType, VoucherNumber, VoucherDate, PartyName, Amount) VALUES ('Sales', 'S-101', '2026-12-10', 'Ravi Stores', 1250)", cn).ExecuteNonQuery()
-            Call New SqlCommand("INSERT INTO Vouchers (EntityType, VoucherNumber, VoucherDate, PartyName, Amount, IsCancelled) VALUES ('Sales', 'S-102', '2026-12-11', 'Void Co', 10, 1)", cn).ExecuteNonQuery()
-            Call New SqlCommand("INSERT INTO Vouchers (EntityType, VoucherNumber, VoucherDate, PartyName, Amount) VALUES ('Payment', 'P-7', '2026-12-12', 'Power Co', 480.5)", cn).ExecuteNonQuery()
-        End Using
+        CreateCompanyDatabase("HomeCo")
+        Execute("HomeCo",
+            "INSERT INTO tblAccountingPeriods (FiscalPeriodID, FiscalPeriod) VALUES (1, '2026-2027')",
+            "INSERT INTO Vouchers (EntityType, VoucherNumber, VoucherDate, PartyName, Amount) VALUES ('Sales', 'S-101', '2026-12-10', 'Ravi Stores', 1250)",
+            "INSERT INTO Vouchers (EntityType, VoucherNumber, VoucherDate, PartyName, Amount, IsCancelled) VALUES ('Sales', 'S-102', '2026-12-11', 'Void Co', 10, 1)",
+            "INSERT INTO Vouchers (EntityType, VoucherNumber, VoucherDate, PartyName, Amount) VALUES ('Payment', 'P-7', '2026-12-12', 'Power Co', 480.5)")
         gCompany.Database = "HomeCo"
-    End Sub
-
-    Private Shared Function FreePort() As Integer
-        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        l.Start()
-        Dim port As Integer = CType(l.LocalEndpoint, Net.IPEndPoint).Port
-        l.Stop()
-        Return port
-    End Function
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Dim pidFile As String = Path.Combine(DataFolder, "SqlServer.pid")
-        If File.Exists(pidFile) Then
-            Try
-                Process.GetProcessById(CInt(File.ReadAllText(pidFile).Trim())).Kill()
-            Catch ex As ArgumentException
-            End Try
-        End If
-        Try
-            Directory.Delete(DataFolder, True)
-        Catch ex As IOException
-        End Try
     End Sub
 End Class
 
