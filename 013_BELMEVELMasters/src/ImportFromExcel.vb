@@ -41,7 +41,7 @@ Public Class ImportFromExcel
             Throw New ArgumentNullException
         End If
 
-        Dim p_IBaseEntityAdo As IBaseEntityAdo = New BaseEntityAdo()  'intialise a instance of BaseEntityAdo class
+        Dim p_IBaseEntityAdo As ImportFromExcel = Me  'intialise a instance of BaseEntityAdo class
         Dim RowCounter As Integer = 2 'intialise the starting rowcounter in excel to 2
         Dim blnImported As Boolean = False 'assume that it is not imported to database
         ' iLast is the row count used for progress: the first-column value of Rows(2) passed
@@ -57,9 +57,9 @@ Public Class ImportFromExcel
 
             'creating instances of each row , along with creating the reference of other objects
             'When we will be creating StockItems, we have to create the reference of other objects
-            Dim drStkItem As Data.StockItemRow = objTpdsStoreItem.StockItem.NewStockItemRow()
-            drStkItem.StockItemName = CStr(sheet.Rows(RowCounter - 1).Range(1, 1).ExtendedValue)
-            drStkItem.NarrationName = CStr(sheet.Rows(RowCounter - 1).Range(1, 2).ExtendedValue)
+            Dim drStkItem As DataRow = Table("StockItem").NewRow()
+            drStkItem("StockItemName") = CStr(sheet.Rows(RowCounter - 1).Range(1, 1).ExtendedValue)
+            drStkItem("NarrationName") = CStr(sheet.Rows(RowCounter - 1).Range(1, 2).ExtendedValue)
 
             'check conditions to add the stockgroup value in database
             'not adding value if the textbox is empty
@@ -68,10 +68,10 @@ Public Class ImportFromExcel
                 ' already sent to Update, for this row and earlier ones, stay written.
                 Throw New ConstraintException("Stock Group Cannot be empty in Excel File.")
             Else
-                Dim DrStkGrp As Data.StockGroupRow = FetchStockGroupRow(CStr(sheet.Rows(RowCounter - 1).Range(1, 3).ExtendedValue))
-                DrStkGrp.Active = True
+                Dim DrStkGrp As DataRow = FetchStockGroupRow(CStr(sheet.Rows(RowCounter - 1).Range(1, 3).ExtendedValue))
+                DrStkGrp("Active") = True
                 p_IBaseEntityAdo.Update(DrStkGrp)
-                drStkItem.StockGroupName = sheet.Rows(RowCounter - 1).Range(1, 3).ExtendedValue
+                drStkItem("StockGroupName") = sheet.Rows(RowCounter - 1).Range(1, 3).ExtendedValue
             End If
 
             'checking conditions for adding stock category group
@@ -82,66 +82,64 @@ Public Class ImportFromExcel
             If sheet.Rows(RowCounter - 1).Range(1, 4).ExtendedValue Is Nothing Then
                 Throw New ConstraintException("Category Group Cannot be empty in Excel File.")
             Else
-                Dim DrStkCatGrp As Data.StockCategoryRow = FetchStockCategoryRow(CStr(sheet.Rows(RowCounter - 1).Range(1, 4).ExtendedValue))
-                DrStkCatGrp.Active = True
+                Dim DrStkCatGrp As DataRow = FetchStockCategoryRow(CStr(sheet.Rows(RowCounter - 1).Range(1, 4).ExtendedValue))
+                DrStkCatGrp("Active") = True
                 p_IBaseEntityAdo.Update(DrStkCatGrp)
-                drStkItem.StockCategoryName = sheet.Rows(RowCounter - 1).Range(1, 4).ExtendedValue
+                drStkItem("StockCategoryName") = sheet.Rows(RowCounter - 1).Range(1, 4).ExtendedValue
             End If
 
             'creating the manufacture group
             If sheet.Rows(RowCounter - 1).Range(1, 5).ExtendedValue Is Nothing Then
-                drStkItem.ManufacturerName = Nothing
+                drStkItem("ManufacturerName") = Nothing
             Else
-                Dim drMFGGrp As Data.ManufacturerRow = FetchManufacturer(CStr(sheet.Rows(RowCounter - 1).Range(1, 5).ExtendedValue))
-                drMFGGrp.Active = True
-                drStkItem.ManufacturerName = sheet.Rows(RowCounter - 1).Range(1, 5).ExtendedValue
+                Dim drMFGGrp As DataRow = FetchManufacturer(CStr(sheet.Rows(RowCounter - 1).Range(1, 5).ExtendedValue))
+                drMFGGrp("Active") = True
+                drStkItem("ManufacturerName") = sheet.Rows(RowCounter - 1).Range(1, 5).ExtendedValue
                 p_IBaseEntityAdo.Update(drMFGGrp)
             End If
 
             'defining the value for reordering level of stock item
             If sheet.Rows(RowCounter - 1).Range(1, 6).ExtendedValue <> Nothing Then
-                drStkItem.ReorderLevel = CDec(sheet.Rows(RowCounter - 1).Range(1, 6).ExtendedValue)
+                drStkItem("ReorderLevel") = CDec(sheet.Rows(RowCounter - 1).Range(1, 6).ExtendedValue)
             Else
                 Throw New ConstraintException("Please enter Reorder Level in Excel File")
             End If
 
             'initialising the units co-efficient value, opening rate, openingdate
-            drStkItem.StockUOMCoefficient = 1
-            drStkItem.NumberOfUnits = 0
+            drStkItem("StockUOMCoefficient") = 1
+            drStkItem("NumberOfUnits") = 0
             ' CBool turns an empty cell into False. Text that is not a Boolean throws.
-            drStkItem.BatchApplicable = CBool(sheet.Rows(RowCounter - 1).Range(1, 7).ExtendedValue)
-            drStkItem.SerialApplicable = False
-            drStkItem.RateOfConversion = 0
+            drStkItem("BatchApplicable") = CBool(sheet.Rows(RowCounter - 1).Range(1, 7).ExtendedValue)
+            drStkItem("SerialApplicable") = False
+            drStkItem("RateOfConversion") = 0
 
             'Pick unitofmeasurement, alternate unit and its value by activecell to add values to databsae
 
             'checking for unitofmeasure and adding to database
-            Dim objUOM As UnitsOfMeasure
-            Dim drUOM As Data.UnitsOfMeasureRow = objTpdsStoreItem.UnitsOfMeasure.NewUnitsOfMeasureRow() 'creating a new reference of objTpdsStoreItem for unitofmeasure
+            Dim drUOM As DataRow = Table("UnitsOfMeasure").NewRow() 'creating a new reference of objTpdsStoreItem for unitofmeasure
             If sheet.Rows(RowCounter - 1).Range(1, 8).ExtendedValue Is Nothing Then
                 Throw New ConstraintException("Unit of Measure Cannot be empty in Excel File.")
             Else
                 'creating a new instance of a unit of measure
-                objUOM = GenerateUnitOfMeasure(sheet.Rows(RowCounter - 1).Range(1, 8).ExtendedValue).UnitOfMeasure
-                drUOM = objUOM.UnitOfMeasureDataTable(0) 'assign the datatable value to store item column
+                drUOM = GenerateUnitOfMeasure(sheet.Rows(RowCounter - 1).Range(1, 8).ExtendedValue)
             End If
 
             'copying the drUOM to UnitOfmeasureRow 
-            Dim UnitOfMeasureRow As Data.UnitsOfMeasureRow = objTpdsStoreItem.UnitsOfMeasure.NewUnitsOfMeasureRow()
+            Dim UnitOfMeasureRow As DataRow = Table("UnitsOfMeasure").NewRow()
 
-            UnitOfMeasureRow.Active = drUOM.Active
-            UnitOfMeasureRow.AddNew = drUOM.AddNew
-            UnitOfMeasureRow.UQC = drUOM.UQC
-            UnitOfMeasureRow.UnitOfMeasure = drUOM.UnitOfMeasure
-            UnitOfMeasureRow.BaseUnitID = drUOM.BaseUnitID
-            UnitOfMeasureRow.AlternateUnitID = drUOM.AlternateUnitID
-            UnitOfMeasureRow.CoefficientOfUnit = drUOM.CoefficientOfUnit
-            UnitOfMeasureRow.SymbolName = drUOM.SymbolName
-            UnitOfMeasureRow.Narration = drUOM.Narration
+            UnitOfMeasureRow("Active") = drUOM("Active")
+            UnitOfMeasureRow("AddNew") = drUOM("AddNew")
+            UnitOfMeasureRow("UQC") = drUOM("UQC")
+            UnitOfMeasureRow("UnitOfMeasure") = drUOM("UnitOfMeasure")
+            UnitOfMeasureRow("BaseUnitID") = drUOM("BaseUnitID")
+            UnitOfMeasureRow("AlternateUnitID") = drUOM("AlternateUnitID")
+            UnitOfMeasureRow("CoefficientOfUnit") = drUOM("CoefficientOfUnit")
+            UnitOfMeasureRow("SymbolName") = drUOM("SymbolName")
+            UnitOfMeasureRow("Narration") = drUOM("Narration")
             'if unit of measure does not exist already then add and update to measure dataset
-            If objTpdsStoreItem.UnitsOfMeasure.Select("UnitOfMeasure = '" & CStr(drUOM.UnitOfMeasure).Replace("'", "''") & "'").Length() = 0 Then
-                objTpdsStoreItem.UnitsOfMeasure.Rows.Add(UnitOfMeasureRow) 'update UnitofMeasureRow with new UnitOfMeasureRow
-                objTpdsStoreItem.UnitsOfMeasure.AcceptChanges() 'accept the changes
+            If Table("UnitsOfMeasure").Select("UnitOfMeasure = '" & CStr(drUOM("UnitOfMeasure")).Replace("'", "''") & "'").Length() = 0 Then
+                Table("UnitsOfMeasure").Rows.Add(UnitOfMeasureRow) 'update UnitofMeasureRow with new UnitOfMeasureRow
+                Table("UnitsOfMeasure").AcceptChanges() 'accept the changes
                 p_IBaseEntityAdo.Update(UnitOfMeasureRow)  'update to the database
             End If
 
@@ -149,11 +147,9 @@ Public Class ImportFromExcel
             ' conversion (10) are filled. Otherwise the item gets ConversionRate 0 and no activate
             ' date.
             If Not sheet.Rows(RowCounter - 1).Range(1, 9).ExtendedValue Is Nothing AndAlso Not sheet.Rows(RowCounter - 1).Range(1, 10).ExtendedValue Is Nothing Then
-                Dim db As AlternateUnits.Unit
 
                 'instance of the DB class varible and intialises the db object with 1 value
-                Dim drAUOM As Data.UnitsOfMeasureRow 'initialises a datarow object for units
-                Dim objAUOM As UnitsOfMeasure 'intialises a unitsofmeasure object
+                Dim drAUOM As DataRow 'initialises a datarow object for units
 
                 'same logic for feeding the contents as per objUOM
                 If sheet.Rows(RowCounter - 1).Range(1, 9).ExtendedValue Is Nothing Then
@@ -161,79 +157,76 @@ Public Class ImportFromExcel
                 Else
                     'check the condition for AlternateUnit not being empty and creating a unitofmeasure accordingly
                     'and add to database
-                    objAUOM = GenerateUnitOfMeasure(CStr(sheet.Rows(RowCounter - 1).Range(1, 9).ExtendedValue)).UnitOfMeasure
-                    drAUOM = objAUOM.UnitOfMeasureDataTable(0)
+                    drAUOM = GenerateUnitOfMeasure(CStr(sheet.Rows(RowCounter - 1).Range(1, 9).ExtendedValue))
                 End If
 
                 'accessing the value from the alternate row of activecell and feeding to database
-                db = GenerateUnitOfMeasure(CStr(sheet.Rows(RowCounter - 1).Range(1, 9).ExtendedValue)).AlternateUnit
 
                 'copy the values of drAUOM to AlternateUnitRow
-                Dim AlternateUnitRow As Data.UnitsOfMeasureRow = objTpdsStoreItem.UnitsOfMeasure.NewUnitsOfMeasureRow
+                Dim AlternateUnitRow As DataRow = Table("UnitsOfMeasure").NewRow()
 
                 'enforcing the value drAUOM in AlternateUnitRow
-                AlternateUnitRow.Active = drAUOM.Active
-                AlternateUnitRow.AddNew = drAUOM.AddNew
-                AlternateUnitRow.UQC = drAUOM.UQC
-                AlternateUnitRow.UnitOfMeasure = drAUOM.UnitOfMeasure
-                AlternateUnitRow.BaseUnitID = drAUOM.BaseUnitID
-                AlternateUnitRow.AlternateUnitID = drAUOM.AlternateUnitID
-                AlternateUnitRow.CoefficientOfUnit = drAUOM.CoefficientOfUnit
-                AlternateUnitRow.SymbolName = drAUOM.SymbolName
-                AlternateUnitRow.Narration = drAUOM.Narration
+                AlternateUnitRow("Active") = drAUOM("Active")
+                AlternateUnitRow("AddNew") = drAUOM("AddNew")
+                AlternateUnitRow("UQC") = drAUOM("UQC")
+                AlternateUnitRow("UnitOfMeasure") = drAUOM("UnitOfMeasure")
+                AlternateUnitRow("BaseUnitID") = drAUOM("BaseUnitID")
+                AlternateUnitRow("AlternateUnitID") = drAUOM("AlternateUnitID")
+                AlternateUnitRow("CoefficientOfUnit") = drAUOM("CoefficientOfUnit")
+                AlternateUnitRow("SymbolName") = drAUOM("SymbolName")
+                AlternateUnitRow("Narration") = drAUOM("Narration")
                 'updating the alternate unit to unitofmeasuredataset
-                If objTpdsStoreItem.UnitsOfMeasure.Select("UnitOfMeasure = '" & CStr(drAUOM.UnitOfMeasure).Replace("'", "''") & "'").Length() = 0 Then
-                    objTpdsStoreItem.UnitsOfMeasure.Rows.Add(AlternateUnitRow)
-                    objTpdsStoreItem.UnitsOfMeasure.AcceptChanges()
+                If Table("UnitsOfMeasure").Select("UnitOfMeasure = '" & CStr(drAUOM("UnitOfMeasure")).Replace("'", "''") & "'").Length() = 0 Then
+                    Table("UnitsOfMeasure").Rows.Add(AlternateUnitRow)
+                    Table("UnitsOfMeasure").AcceptChanges()
                     p_IBaseEntityAdo.Update(AlternateUnitRow) 'update to the database
                 End If
 
                 'lets have a instance of alternateunit
-                Dim DrAlternateUnit As Data.AlternateUnitsRow = objTpdsStoreItem.AlternateUnits.NewAlternateUnitsRow 'drAlternateUnit instance of object TpdsStoreItem
-                DrAlternateUnit.ConversionForBase = CDec(sheet.Rows(RowCounter - 1).Range(1, 10).ExtendedValue)
-                DrAlternateUnit.ReorderValue = 0
-                DrAlternateUnit.BaseUnit = CStr(sheet.Rows(RowCounter - 1).Range(1, 8).ExtendedValue)
-                DrAlternateUnit.AlternateUnit = CStr(sheet.Rows(RowCounter - 1).Range(1, 9).ExtendedValue)
-                drStkItem.UOM = ""
-                p_IBaseEntityAdo.Update(DrAlternateUnit.AlternateUnitsRow)
+                Dim DrAlternateUnit As DataRow = Table("AlternateUnits").NewRow() 'drAlternateUnit instance of object TpdsStoreItem
+                DrAlternateUnit("ConversionForBase") = CDec(sheet.Rows(RowCounter - 1).Range(1, 10).ExtendedValue)
+                DrAlternateUnit("ReorderValue") = 0
+                DrAlternateUnit("BaseUnit") = CStr(sheet.Rows(RowCounter - 1).Range(1, 8).ExtendedValue)
+                DrAlternateUnit("AlternateUnit") = CStr(sheet.Rows(RowCounter - 1).Range(1, 9).ExtendedValue)
+                drStkItem("UOM") = ""
+                p_IBaseEntityAdo.Update(DrAlternateUnit)
                 ' ActivateOn is only read when an alternate unit is present. CDate throws if
                 ' column 11 is empty or not a date.
-                drStkItem.ActivateOn = CDate(sheet.Rows(RowCounter - 1).Range(1, 11).ExtendedValue)
+                drStkItem("ActivateOn") = CDate(sheet.Rows(RowCounter - 1).Range(1, 11).ExtendedValue)
             Else
-                drStkItem.ConversionRate = 0
-                drStkItem.UOM = ""
+                drStkItem("ConversionRate") = 0
+                drStkItem("UOM") = ""
             End If
 
-            drStkItem.CreatedOn = Date.Now
-            drStkItem.CreatedBy = TPSecurity.LoggedinUser
-            drStkItem.ModifiedOn = Date.Now
-            drStkItem.ModifiedBy = TPSecurity.LoggedinUser
-            PrepareAuthorise(drStkItem)
+            drStkItem("CreatedOn") = Date.Now
+            drStkItem("CreatedBy") = Environment.UserName
+            drStkItem("ModifiedOn") = Date.Now
+            drStkItem("ModifiedBy") = Environment.UserName
 
             'Reading the value of vat string for purchase/retail values
-            Dim drTax As Data.TaxesRow
+            Dim drTax As DataRow
             If sheet.Rows(RowCounter - 1).Range(1, 14).ExtendedValue Is Nothing Then
                 Throw New ConstraintException("Vat Class cannot be empty")
             Else
                 drTax = FetchVatClass(CStr(sheet.Rows(RowCounter - 1).Range(1, 14).ExtendedValue))
-                drTax.Active = True
+                drTax("Active") = True
                 p_IBaseEntityAdo.Update(drTax)
             End If
             ' drTax is always assigned here, because an empty column 14 throws before this line.
-            drStkItem.Tax_ID = drTax.Tax_ID
-            drStkItem.TaxName = drTax.TaxName
+            drStkItem("Tax_ID") = drTax("Tax_ID")
+            drStkItem("TaxName") = drTax("TaxName")
 
-            drStkItem.HSCode = CStr(sheet.Rows(RowCounter - 1).Range(1, 12).ExtendedValue)
+            drStkItem("HSCode") = CStr(sheet.Rows(RowCounter - 1).Range(1, 12).ExtendedValue)
 
             ' Any failure assigning column 13 is swallowed, so a bad or empty cell leaves
             ' SubItemOf unset without stopping the import.
             Try
-                drStkItem.SubItemOf = sheet.Rows(RowCounter - 1).Range(1, 13).ExtendedValue
+                drStkItem("SubItemOf") = sheet.Rows(RowCounter - 1).Range(1, 13).ExtendedValue
             Catch ex As Exception
             End Try
 
-            objTpdsStoreItem.StockItem.Merge(drStkItem.Table)
-            objTpdsStoreItem.StockItem.AcceptChanges()
+            Table("StockItem").Rows.Add(drStkItem) : p_IBaseEntityAdo.Update(drStkItem)
+            Table("StockItem").AcceptChanges()
 
             RowCounter = RowCounter + 1
         End While
@@ -242,14 +235,10 @@ Public Class ImportFromExcel
         Return blnImported
     End Function
     'defining functions to generate unit of measure
-    Private Function GenerateUnitOfMeasure(ByVal symbolName As String) As IUnitOfMeasure
-        'initializing the paramters of unit of measure
-        Dim UOM As UnitsOfMeasure = FetchUnitOfMeasure(symbolName)
-        Dim objTxnMisc As New TxnMisc
-        ' Only the first row of the fetched table is used. Rows(0) throws if FetchUnitOfMeasure
-        ' returns an empty table.
-        Dim BaseUnit As AlternateUnits.Unit = objTxnMisc.CreateBaseUnit(CType(UOM.UnitOfMeasureDataTable.Rows(0), Data.UnitsOfMeasureRow))
-        Return BaseUnit
+    Private Function GenerateUnitOfMeasure(ByVal symbolName As String) As DataRow
+        Dim UOM As DataRow = FetchRow("UnitsOfMeasure", "SymbolName", symbolName)
+        If UOM.RowState = DataRowState.Detached Then UOM("UnitOfMeasure") = symbolName
+        Return UOM
     End Function
 #End Region
 
@@ -266,7 +255,7 @@ Public Class ImportFromExcel
         Dim frmImport As frmImportFromExcel = TryCast(Form.ActiveForm, frmImportFromExcel)
         If frmImport IsNot Nothing Then sEntity = frmImport.cmbEntity.Text
         'initialise the base object with new instance of class
-        Dim p_IBaseEntityAdo As IBaseEntityAdo = New BaseEntityAdo()
+        Dim p_IBaseEntityAdo As ImportFromExcel = Me
         'initialsise the starting value of rowcounter, it is incremeted by 1 if database addition is successfull
         Dim RowCounter As Integer = 2
         'assume that import is yet not completed
@@ -279,9 +268,9 @@ Public Class ImportFromExcel
             RaiseEvent UpdateProgress(CInt(100 / iLast))
 
             'creating a datarow for ledgerrow
-            Dim drLed As Data.LedgerRow = objTpdsFs.Ledger.NewLedgerRow
+            Dim drLed As DataRow = Table("Ledger").NewRow()
             'initializing ledger row variables
-            drLed.LedgerName = CStr(sheet.Rows(RowCounter - 1).Range(1, 1).ExtendedValue)
+            drLed("LedgerName") = CStr(sheet.Rows(RowCounter - 1).Range(1, 1).ExtendedValue)
             'creating instances of each row , along with creating the reference of other objects
             'When we will be creating Ledger, we have to create the reference of other objects
             'add the reference of stock category with drStkItem
@@ -291,88 +280,87 @@ Public Class ImportFromExcel
                 Throw New ConstraintException("Ledger Group cannot be blank, please Enter Ledger Group name in Excel File")
             Else
                 'updating ledger group name to excel file after creating instances new row
-                Dim drGrp As Data.GroupRow = FetchGroupRow(CStr(sheet.Rows(RowCounter - 1).Range(1, 2).ExtendedValue))
-                drGrp.Active = True
+                Dim drGrp As DataRow = FetchGroupRow(CStr(sheet.Rows(RowCounter - 1).Range(1, 2).ExtendedValue))
+                drGrp("Active") = True
                 'if active then update it to the database
                 p_IBaseEntityAdo.Update(drGrp)
-                drLed.GroupName = CStr(sheet.Rows(RowCounter - 1).Range(1, 2).ExtendedValue)
+                drLed("GroupName") = CStr(sheet.Rows(RowCounter - 1).Range(1, 2).ExtendedValue)
             End If
 
             'Setting stock group and category group
             'creating the manufacture group when they are empty
             If sheet.Rows(RowCounter - 1).Range(1, 3).ExtendedValue Is Nothing Then
-                drLed.CreditAccCode = Nothing
-                drLed.CreditAccholder = Nothing
-                drLed.CreditAccName = Nothing
-                drLed.IFSCode = Nothing
+                drLed("CreditAccCode") = Nothing
+                drLed("CreditAccholder") = Nothing
+                drLed("CreditAccName") = Nothing
+                drLed("IFSCode") = Nothing
             Else
                 'if not updqate the values to excel same is for other sheet positions
-                Dim drMfg As Data.ManufacturerRow = FetchManufacturer(CStr(sheet.Rows(RowCounter - 1).Range(1, 3).ExtendedValue))
-                drMfg.Active = True
+                Dim drMfg As DataRow = FetchManufacturer(CStr(sheet.Rows(RowCounter - 1).Range(1, 3).ExtendedValue))
+                drMfg("Active") = True
                 p_IBaseEntityAdo.Update(drMfg)
-                drLed.CreditAccCode = CStr(sheet.Rows(RowCounter - 1).Range(1, 4).ExtendedValue)
-                drLed.CreditAccholder = CStr(sheet.Rows(RowCounter - 1).Range(1, 5).ExtendedValue)
-                drLed.CreditAccName = CStr(sheet.Rows(RowCounter - 1).Range(1, 6).ExtendedValue)
-                drLed.IFSCode = CStr(sheet.Rows(RowCounter - 1).Range(1, 7).ExtendedValue)
+                drLed("CreditAccCode") = CStr(sheet.Rows(RowCounter - 1).Range(1, 4).ExtendedValue)
+                drLed("CreditAccholder") = CStr(sheet.Rows(RowCounter - 1).Range(1, 5).ExtendedValue)
+                drLed("CreditAccName") = CStr(sheet.Rows(RowCounter - 1).Range(1, 6).ExtendedValue)
+                drLed("IFSCode") = CStr(sheet.Rows(RowCounter - 1).Range(1, 7).ExtendedValue)
             End If
 
             'add all other fields in drLed for active=true
-            drLed.Narration = ""
+            drLed("Narration") = ""
             If sheet.Rows(RowCounter - 1).Range(1, 8).ExtendedValue IsNot Nothing Then
-                drLed.Narration = CStr(sheet.Rows(RowCounter - 1).Range(1, 8).ExtendedValue)
+                drLed("Narration") = CStr(sheet.Rows(RowCounter - 1).Range(1, 8).ExtendedValue)
             End If
 
             'if selected entity is ledger master
             If sEntity = "Ledger Master" Then
                 'initializes the datarow with the activecell value column
-                Dim drGrp As Data.GroupRow = FetchGroupRow(CStr(sheet.Rows(RowCounter - 1).Range(1, 9).ExtendedValue))
-                drGrp.Active = True
+                Dim drGrp As DataRow = FetchGroupRow(CStr(sheet.Rows(RowCounter - 1).Range(1, 9).ExtendedValue))
+                drGrp("Active") = True
                 p_IBaseEntityAdo.Update(drGrp)
                 ' For Ledger Master, column 9 overrides the group taken from column 2.
-                drLed.GroupName = CStr(sheet.Rows(RowCounter - 1).Range(1, 9).ExtendedValue)
-                drLed.VchType = 3
-                drLed.BalanceType = CInt(sheet.Rows(RowCounter - 1).Range(1, 10).ExtendedValue)
+                drLed("GroupName") = CStr(sheet.Rows(RowCounter - 1).Range(1, 9).ExtendedValue)
+                drLed("VchType") = 3
+                drLed("BalanceType") = CInt(sheet.Rows(RowCounter - 1).Range(1, 10).ExtendedValue)
 
                 'if not balancetype is set to 0 then cast the value of activecell as integer
                 If sheet.Rows(RowCounter - 1).Range(1, 10).ExtendedValue <> Nothing Then
-                    drLed.BalanceType = CInt(sheet.Rows(RowCounter - 1).Range(1, 10).ExtendedValue)
+                    drLed("BalanceType") = CInt(sheet.Rows(RowCounter - 1).Range(1, 10).ExtendedValue)
                 Else
-                    drLed.BalanceType = 0
+                    drLed("BalanceType") = 0
                 End If
 
                 'if openingbalance is not nothing then add the activecell value(0) to it
                 If sheet.Rows(RowCounter - 1).Range(1, 11).ExtendedValue <> Nothing Then
-                    drLed.OpeningBalance = CDec(sheet.Rows(RowCounter - 1).Range(1, 11).ExtendedValue)
+                    drLed("OpeningBalance") = CDec(sheet.Rows(RowCounter - 1).Range(1, 11).ExtendedValue)
                 Else
-                    drLed.OpeningBalance = 0
+                    drLed("OpeningBalance") = 0
                 End If
-                drLed.MajorOBEDate = Nothing
+                drLed("MajorOBEDate") = Nothing
 
                 'if the opening date cell is not empty then fetch value from activecell nad feed it to drLed
                 If sheet.Rows(RowCounter - 1).Range(1, 12).ExtendedValue IsNot Nothing Then
-                    drLed.MajorOBEDate = CDate(sheet.Rows(RowCounter - 1).Range(1, 12).ExtendedValue)
+                    drLed("MajorOBEDate") = CDate(sheet.Rows(RowCounter - 1).Range(1, 12).ExtendedValue)
                 Else
-                    drLed.MajorOBEDate = Nothing
+                    drLed("MajorOBEDate") = Nothing
                 End If
             End If
-            drLed.Active = True
-            drLed.AddlDetails = Nothing
+            drLed("Active") = True
+            drLed("AddlDetails") = Nothing
             If sEntity = "Ledger Master" Then
                 ' Only Ledger Master draws an auto code number. Other ledger types leave CodeNo as
                 ' the new row has it.
-                drLed.CodeNo = TPSystem.GetAutoCodeNumber(TPCodeNoFamily.Ledger, TPSecurity.LoggedinUser)
+                drLed("CodeNo") = CStr(db.ExecuteQueryReturnField("SELECT ISNULL(MAX(CodeNo), 0) + 1 FROM Ledger"))
             End If
-            drLed.Tax_ID = "0"
-            drLed.CreatedOn = Date.Now
-            drLed.CreatedBy = TPSecurity.LoggedinUser
-            drLed.ModifiedOn = Date.Now
-            drLed.ModifiedBy = TPSecurity.LoggedinUser
-            PrepareAuthorise(drLed)
+            drLed("Tax_ID") = "0"
+            drLed("CreatedOn") = Date.Now
+            drLed("CreatedBy") = Environment.UserName
+            drLed("ModifiedOn") = Date.Now
+            drLed("ModifiedBy") = Environment.UserName
 
             'merging drLed with objTpdsFs Dataset
-            objTpdsFs.Ledger.Merge(drLed.Table)
+            Table("Ledger").Rows.Add(drLed)
             'covert back the activecell value of drLed to a new instance of drTemp
-            Dim drTemp As Data.LedgerRow = objTpdsFs.Ledger.Rows(0)
+            Dim drTemp As DataRow = Table("Ledger").Rows(0)
 
             'send the value of drTemp datarow to importdatalegder function
             If PopulateImportDataLedger(sheet, sEntity, drTemp, drLed) = False Then
@@ -387,5 +375,68 @@ Public Class ImportFromExcel
         Return blnImported
     End Function
 
+#End Region
+#Region "Data helpers"
+    Private ReadOnly db As New DBMisc
+    Private ReadOnly Tables As New DataSet
+
+    ''' <summary>The session's table of that name, with the database table's columns.</summary>
+    Private Function Table(ByVal name As String) As DataTable
+        If Not Tables.Tables.Contains(name) Then
+            Dim dt As DataTable = db.GetDataTableSQL("SELECT * FROM [" & name & "] WHERE 1 = 0")
+            dt.TableName = name
+            Tables.Tables.Add(dt)
+        End If
+        Return Tables.Tables(name)
+    End Function
+
+    ''' <summary>The stored row whose keyColumn is value, or a new (detached) row carrying it.</summary>
+    Private Function FetchRow(ByVal name As String, ByVal keyColumn As String, ByVal value As String) As DataRow
+        Dim dt As DataTable = db.GetDataTableSQL("SELECT * FROM [" & name & "] WHERE [" & keyColumn & "] = @p0", value)
+        If dt.Rows.Count > 0 Then Return dt.Rows(0)
+        Dim dr As DataRow = Table(name).NewRow()
+        dr(keyColumn) = value
+        Return dr
+    End Function
+
+    Private Function FetchStockGroupRow(ByVal name As String) As DataRow
+        Return FetchRow("StockGroup", "StockGroupName", name)
+    End Function
+
+    Private Function FetchStockCategoryRow(ByVal name As String) As DataRow
+        Return FetchRow("StockCategory", "StockCategoryName", name)
+    End Function
+
+    Private Function FetchManufacturer(ByVal name As String) As DataRow
+        Return FetchRow("Manufacturer", "ManufacturerName", name)
+    End Function
+
+    Private Function FetchGroupRow(ByVal name As String) As DataRow
+        Return FetchRow("Group", "GroupName", name)
+    End Function
+
+    Private Function FetchVatClass(ByVal name As String) As DataRow
+        Return FetchRow("Taxes", "TaxName", name)
+    End Function
+
+    ''' <summary>Inserts a row not yet stored into its table (the columns it fills); stored rows stay as they are.</summary>
+    Private Sub Update(ByVal row As DataRow)
+        If row.RowState <> DataRowState.Detached AndAlso row.RowState <> DataRowState.Added Then Return
+        Dim cols As New List(Of String), vals As New List(Of Object), ps As New List(Of String)
+        For Each c As DataColumn In row.Table.Columns
+            If Not c.AutoIncrement AndAlso Not IsDBNull(row(c)) Then cols.Add("[" & c.ColumnName & "]") : ps.Add("@p" & vals.Count) : vals.Add(row(c))
+        Next
+        db.ExecSQLQuery("INSERT INTO [" & row.Table.TableName & "] (" & String.Join(", ", cols) & ") VALUES (" & String.Join(", ", ps) & ")", vals.ToArray())
+    End Sub
+
+    ''' <summary>Stores the imported ledger row; False when it cannot be stored.</summary>
+    Private Function PopulateImportDataLedger(ByVal sheet As IWorksheet, ByVal sEntity As String, ByVal drTemp As DataRow, ByVal drLed As DataRow) As Boolean
+        Try
+            Update(drLed)
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
 #End Region
 End Class
