@@ -15,8 +15,8 @@ Imports System.IO
 Imports System.Resources
 Imports log4net
 ''' <summary>
-''' Reads rows of a worksheet into objTpdsStoreItem and objTpdsFs and writes related masters through
-''' IBaseEntityAdo. UpdateProgress is raised once per row with a percentage step.
+''' Reads rows of a worksheet into the session's tables (Table) and writes them and related masters through
+''' DBMisc (Update). UpdateProgress is raised once per row with a percentage step.
 ''' </summary>
 Public Class ImportFromExcel
 
@@ -41,7 +41,6 @@ Public Class ImportFromExcel
             Throw New ArgumentNullException
         End If
 
-        Dim p_IBaseEntityAdo As ImportFromExcel = Me  'intialise a instance of BaseEntityAdo class
         Dim RowCounter As Integer = 2 'intialise the starting rowcounter in excel to 2
         Dim blnImported As Boolean = False 'assume that it is not imported to database
         ' iLast is the row count used for progress: the first-column value of Rows(2) passed
@@ -70,7 +69,7 @@ Public Class ImportFromExcel
             Else
                 Dim DrStkGrp As DataRow = FetchStockGroupRow(CStr(sheet.Rows(RowCounter - 1).Range(1, 3).ExtendedValue))
                 DrStkGrp("Active") = True
-                p_IBaseEntityAdo.Update(DrStkGrp)
+                Update(DrStkGrp)
                 drStkItem("StockGroupName") = sheet.Rows(RowCounter - 1).Range(1, 3).ExtendedValue
             End If
 
@@ -84,7 +83,7 @@ Public Class ImportFromExcel
             Else
                 Dim DrStkCatGrp As DataRow = FetchStockCategoryRow(CStr(sheet.Rows(RowCounter - 1).Range(1, 4).ExtendedValue))
                 DrStkCatGrp("Active") = True
-                p_IBaseEntityAdo.Update(DrStkCatGrp)
+                Update(DrStkCatGrp)
                 drStkItem("StockCategoryName") = sheet.Rows(RowCounter - 1).Range(1, 4).ExtendedValue
             End If
 
@@ -95,7 +94,7 @@ Public Class ImportFromExcel
                 Dim drMFGGrp As DataRow = FetchManufacturer(CStr(sheet.Rows(RowCounter - 1).Range(1, 5).ExtendedValue))
                 drMFGGrp("Active") = True
                 drStkItem("ManufacturerName") = sheet.Rows(RowCounter - 1).Range(1, 5).ExtendedValue
-                p_IBaseEntityAdo.Update(drMFGGrp)
+                Update(drMFGGrp)
             End If
 
             'defining the value for reordering level of stock item
@@ -140,7 +139,7 @@ Public Class ImportFromExcel
             If Table("UnitsOfMeasure").Select("UnitOfMeasure = '" & CStr(drUOM("UnitOfMeasure")).Replace("'", "''") & "'").Length() = 0 Then
                 Table("UnitsOfMeasure").Rows.Add(UnitOfMeasureRow) 'update UnitofMeasureRow with new UnitOfMeasureRow
                 Table("UnitsOfMeasure").AcceptChanges() 'accept the changes
-                p_IBaseEntityAdo.Update(UnitOfMeasureRow)  'update to the database
+                Update(UnitOfMeasureRow)  'update to the database
             End If
 
             ' The alternate unit block runs only when both the alternate unit (9) and the
@@ -179,7 +178,7 @@ Public Class ImportFromExcel
                 If Table("UnitsOfMeasure").Select("UnitOfMeasure = '" & CStr(drAUOM("UnitOfMeasure")).Replace("'", "''") & "'").Length() = 0 Then
                     Table("UnitsOfMeasure").Rows.Add(AlternateUnitRow)
                     Table("UnitsOfMeasure").AcceptChanges()
-                    p_IBaseEntityAdo.Update(AlternateUnitRow) 'update to the database
+                    Update(AlternateUnitRow) 'update to the database
                 End If
 
                 'lets have a instance of alternateunit
@@ -189,7 +188,7 @@ Public Class ImportFromExcel
                 DrAlternateUnit("BaseUnit") = CStr(sheet.Rows(RowCounter - 1).Range(1, 8).ExtendedValue)
                 DrAlternateUnit("AlternateUnit") = CStr(sheet.Rows(RowCounter - 1).Range(1, 9).ExtendedValue)
                 drStkItem("UOM") = ""
-                p_IBaseEntityAdo.Update(DrAlternateUnit)
+                Update(DrAlternateUnit)
                 ' ActivateOn is only read when an alternate unit is present. CDate throws if
                 ' column 11 is empty or not a date.
                 drStkItem("ActivateOn") = CDate(sheet.Rows(RowCounter - 1).Range(1, 11).ExtendedValue)
@@ -210,7 +209,7 @@ Public Class ImportFromExcel
             Else
                 drTax = FetchVatClass(CStr(sheet.Rows(RowCounter - 1).Range(1, 14).ExtendedValue))
                 drTax("Active") = True
-                p_IBaseEntityAdo.Update(drTax)
+                Update(drTax)
             End If
             ' drTax is always assigned here, because an empty column 14 throws before this line.
             drStkItem("Tax_ID") = drTax("Tax_ID")
@@ -225,7 +224,7 @@ Public Class ImportFromExcel
             Catch ex As Exception
             End Try
 
-            Table("StockItem").Rows.Add(drStkItem) : p_IBaseEntityAdo.Update(drStkItem)
+            Table("StockItem").Rows.Add(drStkItem) : Update(drStkItem)
             Table("StockItem").AcceptChanges()
 
             RowCounter = RowCounter + 1
@@ -255,7 +254,6 @@ Public Class ImportFromExcel
         Dim frmImport As frmImportFromExcel = TryCast(Form.ActiveForm, frmImportFromExcel)
         If frmImport IsNot Nothing Then sEntity = frmImport.cmbEntity.Text
         'initialise the base object with new instance of class
-        Dim p_IBaseEntityAdo As ImportFromExcel = Me
         'initialsise the starting value of rowcounter, it is incremeted by 1 if database addition is successfull
         Dim RowCounter As Integer = 2
         'assume that import is yet not completed
@@ -283,7 +281,7 @@ Public Class ImportFromExcel
                 Dim drGrp As DataRow = FetchGroupRow(CStr(sheet.Rows(RowCounter - 1).Range(1, 2).ExtendedValue))
                 drGrp("Active") = True
                 'if active then update it to the database
-                p_IBaseEntityAdo.Update(drGrp)
+                Update(drGrp)
                 drLed("GroupName") = CStr(sheet.Rows(RowCounter - 1).Range(1, 2).ExtendedValue)
             End If
 
@@ -298,7 +296,7 @@ Public Class ImportFromExcel
                 'if not updqate the values to excel same is for other sheet positions
                 Dim drMfg As DataRow = FetchManufacturer(CStr(sheet.Rows(RowCounter - 1).Range(1, 3).ExtendedValue))
                 drMfg("Active") = True
-                p_IBaseEntityAdo.Update(drMfg)
+                Update(drMfg)
                 drLed("CreditAccCode") = CStr(sheet.Rows(RowCounter - 1).Range(1, 4).ExtendedValue)
                 drLed("CreditAccholder") = CStr(sheet.Rows(RowCounter - 1).Range(1, 5).ExtendedValue)
                 drLed("CreditAccName") = CStr(sheet.Rows(RowCounter - 1).Range(1, 6).ExtendedValue)
@@ -316,7 +314,7 @@ Public Class ImportFromExcel
                 'initializes the datarow with the activecell value column
                 Dim drGrp As DataRow = FetchGroupRow(CStr(sheet.Rows(RowCounter - 1).Range(1, 9).ExtendedValue))
                 drGrp("Active") = True
-                p_IBaseEntityAdo.Update(drGrp)
+                Update(drGrp)
                 ' For Ledger Master, column 9 overrides the group taken from column 2.
                 drLed("GroupName") = CStr(sheet.Rows(RowCounter - 1).Range(1, 9).ExtendedValue)
                 drLed("VchType") = 3
@@ -380,10 +378,10 @@ Public Class ImportFromExcel
     Private ReadOnly db As New DBMisc
     Private ReadOnly Tables As New DataSet
 
-    ''' <summary>The session's table of that name, with the database table's columns.</summary>
+    ''' <summary>The session's table of that name, filled from the database.</summary>
     Private Function Table(ByVal name As String) As DataTable
         If Not Tables.Tables.Contains(name) Then
-            Dim dt As DataTable = db.GetDataTableSQL("SELECT * FROM [" & name & "] WHERE 1 = 0")
+            Dim dt As DataTable = db.GetDataTableSQL("SELECT * FROM [" & name & "]")
             dt.TableName = name
             Tables.Tables.Add(dt)
         End If
@@ -419,9 +417,9 @@ Public Class ImportFromExcel
         Return FetchRow("Taxes", "TaxName", name)
     End Function
 
-    ''' <summary>Inserts a row not yet stored into its table (the columns it fills); stored rows stay as they are.</summary>
+    ''' <summary>Inserts a row of a session table into the database (the columns it fills); rows fetched as stored stay as they are.</summary>
     Private Sub Update(ByVal row As DataRow)
-        If row.RowState <> DataRowState.Detached AndAlso row.RowState <> DataRowState.Added Then Return
+        If row.Table.DataSet IsNot Tables Then Return
         Dim cols As New List(Of String), vals As New List(Of Object), ps As New List(Of String)
         For Each c As DataColumn In row.Table.Columns
             If Not c.AutoIncrement AndAlso Not IsDBNull(row(c)) Then cols.Add("[" & c.ColumnName & "]") : ps.Add("@p" & vals.Count) : vals.Add(row(c))
