@@ -1,5 +1,4 @@
 Imports BELMEVEL.Repository
-Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 Partial Public Class frmTestLedger
     Implements IDataEntry
     Implements IWindowID
@@ -132,7 +131,7 @@ Partial Public Class frmTestLedger
         ' This is taken from the item data of the selected cmbUnderView row before ledger.Name
         ' gets its placeholder below. The same text is put back into cmbUnderView.Text after
         ' SetObjectAndGetDRCR has run.
-        mName = VB6.GetItemData(Me.cmbUnderView, Me.cmbUnderView.SelectedIndex)
+        mName = CStr(Me.cmbUnderView.SelectedValue)
 
         ' Naming Temporary Pass till combo boxes are changing indexe
         ledger.Name = "Ledger"
