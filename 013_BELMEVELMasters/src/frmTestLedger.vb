@@ -398,7 +398,7 @@ Partial Public Class frmTestLedger
             txtOpBal.Text = RApp.Extensions.GetValue(RecordPosition, "Opening Balance", "ID")
             cmbDrCr.SelectedIndex = RApp.Extensions.GetValue(RecordPosition, "Dr/Cr", "ID")
         Catch
-            MsgBox(ClsCommon.ResourceManager.GetString("The_Name_given_is_not_right"))
+            MsgBox(My.Resources.ResourceManager.GetString("The_Name_given_is_not_right"))
         End Try
     End Sub
 
@@ -640,7 +640,7 @@ Partial Public Class frmTestLedger
                 ' it shows first. Each such call inserts one more row, and an earlier one is not
                 ' looked for.
                 .DataTable.Rows.InsertAt(drTemp, 0)
-                .DataTable.Rows(0).Item("Name") = ClsCommon.sPRIMARYLedgers
+                .DataTable.Rows(0).Item("Name") = [Global].PRIMARY
                 .DataTable.Rows(0).Item("ID") = 0
             End If
             .ID = iTempPrev
