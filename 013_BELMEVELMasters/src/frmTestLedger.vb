@@ -104,7 +104,7 @@ Partial Public Class frmTestLedger
         MyBase.NotifyMasterSave = True
 
         'reintroducing old style 
-        initializationTable = Extension.GetAllLedgersForAlias()
+        initializationTable = New DBMisc().GetDataTableSQL("SELECT ID, Name FROM Ledger")
 
         'Reinitialize data tables used
         InitializeDataTables()
@@ -290,7 +290,7 @@ Partial Public Class frmTestLedger
         FillServiceTaxCombo()
 
         ''reintroducing old style 
-        initializationTable = Extension.GetAllLedgersForAlias()
+        initializationTable = New DBMisc().GetDataTableSQL("SELECT ID, Name FROM Ledger")
 
         InitializeDataTables()
         GetAllMasters(eFeatures.efLedger)
@@ -688,7 +688,7 @@ Partial Public Class frmTestLedger
 
         Dim temp As String
         If (ledger.Name <> txtName.Text) Then
-            temp = Extension.RealValueExists(txtName.Text, "ledger")
+            temp = New DBMisc().ExecuteQueryReturnField("SELECT Name FROM Ledger WHERE Name = @p0", txtName.Text)
             If Not temp Is Nothing Then
                 txtName.Focus()
                 Return False
