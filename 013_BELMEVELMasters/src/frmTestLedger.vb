@@ -418,7 +418,7 @@ Partial Public Class frmTestLedger
                 cmbDrCr.SelectedIndex = 0
             End If
         Catch ae As ArgumentException
-            Throw New BELMEVEL.DesignByContractException(ae.Message)
+            Throw New BELMEVELException(ae.Message)
         End Try
     End Sub
 
