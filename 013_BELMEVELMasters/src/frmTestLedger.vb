@@ -395,8 +395,8 @@ Partial Public Class frmTestLedger
                 sql = "Maintain"
             End If
             dtTemp = mLedgerDataTable
-            txtOpBal.Text = RApp.Extensions.GetValue(RecordPosition, "Opening Balance", "ID")
-            cmbDrCr.SelectedIndex = RApp.Extensions.GetValue(RecordPosition, "Dr/Cr", "ID")
+            txtOpBal.Text = dtTemp.Rows(RecordPosition).Item("Opening Balance")
+            cmbDrCr.SelectedIndex = dtTemp.Rows(RecordPosition).Item("Dr/Cr")
         Catch
             MsgBox(My.Resources.ResourceManager.GetString("The_Name_given_is_not_right"))
         End Try
