@@ -333,7 +333,7 @@ Partial Public Class frmTestLedger
     Private Sub RefreshLedgerDatatableOld()
         Dim tLedger As ILedger
         tLedger = ledger.CreateNewTemplate
-        DBInterface.GetInstance().ReadObject(tLedger)
+        tLedger.Reload()
         setColumns()
 
         Dim temprow As DataRow
