@@ -1,5 +1,4 @@
 Imports BELMEVEL.Repository
-Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 Partial Public Class frmTestLedger
     Implements IDataEntry
     Implements IWindowID
@@ -105,7 +104,7 @@ Partial Public Class frmTestLedger
         MyBase.NotifyMasterSave = True
 
         'reintroducing old style 
-        initializationTable = Extension.GetAllLedgersForAlias()
+        initializationTable = New DBMisc().GetDataTableSQL("SELECT ID, Name FROM Ledger")
 
         'Reinitialize data tables used
         InitializeDataTables()
@@ -132,7 +131,7 @@ Partial Public Class frmTestLedger
         ' This is taken from the item data of the selected cmbUnderView row before ledger.Name
         ' gets its placeholder below. The same text is put back into cmbUnderView.Text after
         ' SetObjectAndGetDRCR has run.
-        mName = VB6.GetItemData(Me.cmbUnderView, Me.cmbUnderView.SelectedIndex)
+        mName = CStr(Me.cmbUnderView.SelectedValue)
 
         ' Naming Temporary Pass till combo boxes are changing indexe
         ledger.Name = "Ledger"
@@ -291,7 +290,7 @@ Partial Public Class frmTestLedger
         FillServiceTaxCombo()
 
         ''reintroducing old style 
-        initializationTable = Extension.GetAllLedgersForAlias()
+        initializationTable = New DBMisc().GetDataTableSQL("SELECT ID, Name FROM Ledger")
 
         InitializeDataTables()
         GetAllMasters(eFeatures.efLedger)
@@ -334,7 +333,7 @@ Partial Public Class frmTestLedger
     Private Sub RefreshLedgerDatatableOld()
         Dim tLedger As ILedger
         tLedger = ledger.CreateNewTemplate
-        DBInterface.GetInstance().ReadObject(tLedger)
+        tLedger.Reload()
         setColumns()
 
         Dim temprow As DataRow
@@ -396,10 +395,10 @@ Partial Public Class frmTestLedger
                 sql = "Maintain"
             End If
             dtTemp = mLedgerDataTable
-            txtOpBal.Text = RApp.Extensions.GetValue(RecordPosition, "Opening Balance", "ID")
-            cmbDrCr.SelectedIndex = RApp.Extensions.GetValue(RecordPosition, "Dr/Cr", "ID")
+            txtOpBal.Text = dtTemp.Rows(RecordPosition).Item("Opening Balance")
+            cmbDrCr.SelectedIndex = dtTemp.Rows(RecordPosition).Item("Dr/Cr")
         Catch
-            MsgBox(ClsCommon.ResourceManager.GetString("The_Name_given_is_not_right"))
+            MsgBox(My.Resources.ResourceManager.GetString("The_Name_given_is_not_right"))
         End Try
     End Sub
 
@@ -419,7 +418,7 @@ Partial Public Class frmTestLedger
                 cmbDrCr.SelectedIndex = 0
             End If
         Catch ae As ArgumentException
-            Throw New BELMEVEL.DesignByContractException(ae.Message)
+            Throw New BELMEVELException(ae.Message)
         End Try
     End Sub
 
@@ -641,7 +640,7 @@ Partial Public Class frmTestLedger
                 ' it shows first. Each such call inserts one more row, and an earlier one is not
                 ' looked for.
                 .DataTable.Rows.InsertAt(drTemp, 0)
-                .DataTable.Rows(0).Item("Name") = ClsCommon.sPRIMARYLedgers
+                .DataTable.Rows(0).Item("Name") = [Global].PRIMARY
                 .DataTable.Rows(0).Item("ID") = 0
             End If
             .ID = iTempPrev
@@ -689,7 +688,7 @@ Partial Public Class frmTestLedger
 
         Dim temp As String
         If (ledger.Name <> txtName.Text) Then
-            temp = Extension.RealValueExists(txtName.Text, "ledger")
+            temp = New DBMisc().ExecuteQueryReturnField("SELECT Name FROM Ledger WHERE Name = @p0", txtName.Text)
             If Not temp Is Nothing Then
                 txtName.Focus()
                 Return False
