@@ -21,6 +21,7 @@ Public Class StockItemDefaultLedgerList
     Dim _TaxClassification As eTaxClassification
     Dim _Ledger As ILedger
     Dim _LedgerID As Integer
+    Dim _ID As Integer
 #End Region 'Member Variables
 
 #Region "Constructors"
@@ -256,8 +257,8 @@ Public Class StockItemDefaultLedgerList
                     ledgerlist.LoadData(3, Me.StockItem.ID)
                 End If
                 Dim Row As DataRow
-                Dim Ledlist As StockItemDefaultLedger
-                Ledlist = New StockItemDefaultLedger(ledgerlist.View)
+                Dim Ledlist As StockItemDefaultLedgerList
+                Ledlist = New StockItemDefaultLedgerList(ledgerlist.View)
                 For Each Row In ledgerlist.Table.Rows
                     Ledlist.AddNew()
                     ' CType throws on a DBNull TAX_CLASSIFICATION. The Catch below turns that into
@@ -290,7 +291,7 @@ Public Class StockItemDefaultLedgerList
         Dim XML As String = ""
         XML = XML & "<XRoot>"
         XML = XML & "<DEFLEDGERLIST>"
-        XML = XML & "<ID>" & Me.Id & "</ID>"
+        XML = XML & "<ID>" & Me.PrimaryKey & "</ID>"
         XML = XML & "<SALES>" & Me.Sales & "</SALES>"
         XML = XML & "<LEDGER_FROM_ITEM>" & Me.LedgerFromItem & "</LEDGER_FROM_ITEM>"
         XML = XML & "<PERCENTAGE>" & Me.Percentage & "</PERCENTAGE>"
