@@ -505,9 +505,7 @@ End Class
     End Property
 
     Protected Overrides Function GetView() As Common.IBaseView
-        ' The view is resolved through the shared manager by table and alias, not taken from the
-        ' view passed to the constructor.
-        Return CType((CType(TPPIAPIManager.GetInstance, IManager).View(TABLE_COST_CENTRE_CLASSES, TABLE_COST_CENTRE_CLASSES_ALIAS)), ICostCentreClassView)
+        Return m_view
     End Function
 
     Public ReadOnly Property RemoteID() As String Implements ICostCentreClass.RemoteID
