@@ -643,7 +643,8 @@ End Class
 
 
         Dim ccdetail As ICostCentreClassDetail
-        For Each ccdetail In Me.CostcentreDetails
+        For i As Integer = 0 To Me.CostcentreDetails.Count - 1
+            ccdetail = CType(CType(Me.CostcentreDetails, IBaseView).GetEntity(i), ICostCentreClassDetail)
 
             resultstring += ccdetail.GetXML()
 
