@@ -95,7 +95,7 @@ Partial Public Class frmWorkCenter
         Dim dt As DataTable
         Dim m As IMachine
 
-        dt = getDataTableFromSQLCommand("SELECT DISTINCT mdl_code FROM Machine ")
+        dt = New DBMisc().GetDataTableSQL("SELECT DISTINCT mdl_code FROM Machine ")
 
         ' The key is cleared first so it can be set on the added column at the end.
         dt.PrimaryKey = Nothing
