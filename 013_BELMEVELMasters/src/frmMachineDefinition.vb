@@ -37,6 +37,8 @@ Public Class frmMachineDefinition
     ''' CreateNew.
     ''' </summary>
     Private machine As IMachineDefinition
+    ''' <summary>The generic master and audit messages of the last save, and the identity column of its row.</summary>
+    Private genericMST, genericAud, identityColumnName As String
 #End Region
 
     Public Sub New()
@@ -207,7 +209,7 @@ Public Class frmMachineDefinition
     ''' <remarks></remarks>
     Private Sub FeaturesChanged() Implements ITrackFeatures.FeaturesChanged
         ' Only acts in update mode.
-        If Not UpdateMode Then Exit Sub
+        If IsAddMode Then Exit Sub
 
     End Sub
 
@@ -407,7 +409,7 @@ Public Class frmMachineDefinition
 
         ' Update mode overwrites the loaded definition; otherwise a new record is created under
         ' the name typed.
-        If UpdateMode Then result = InternalSave() Else result = InternalSaveAs(txtMachineDefinition.Text)
+        If Not IsAddMode Then result = InternalSave() Else result = InternalSaveAs(txtMachineDefinition.Text)
 
         If Not result Then Return False
 

@@ -8,6 +8,8 @@ Partial Public Class frmWorkCenter
     ''' True once the name typed matches an existing work centre in the under-view list.
     ''' </summary>
     Private ItemInList As Boolean
+    ''' <summary>True after a new entry is saved, until the under-view list is refilled.</summary>
+    Private NewAndDirty As Boolean
 
     ''' <summary>
     ''' The record being edited. It is replaced whenever a positive ID is selected, and every
