@@ -39,6 +39,8 @@ Public Class frmMachineDefinition
     Private machine As IMachineDefinition
     ''' <summary>The generic master and audit messages of the last save, and the identity column of its row.</summary>
     Private genericMST, genericAud, identityColumnName As String
+    ''' <summary>Raised after a successful save, with the saved name and the under-view ID.</summary>
+    Public Event AfterMasterSave(ByVal sender As Object, ByVal e As MasterSaveEventArgs)
 #End Region
 
     Public Sub New()
@@ -420,7 +422,7 @@ Public Class frmMachineDefinition
             .ChangeAgent = cmbUnderView.Text
             .NewValue = txtMachineDefinition.Text
             ' The event carries the ID of the row selected in the under-view list.
-            .ID = FindID(cmbUnderView, cmbUnderView.SelectedIndex)
+            .ID = cmbUnderView.SelectedValue
 
         End With
 
