@@ -37,6 +37,10 @@ Public Class frmMachineDefinition
     ''' CreateNew.
     ''' </summary>
     Private machine As IMachineDefinition
+    ''' <summary>The generic master and audit messages of the last save, and the identity column of its row.</summary>
+    Private genericMST, genericAud, identityColumnName As String
+    ''' <summary>Raised after a successful save, with the saved name and the under-view ID.</summary>
+    Public Event AfterMasterSave(ByVal sender As Object, ByVal e As MasterSaveEventArgs)
 #End Region
 
     Public Sub New()
@@ -207,7 +211,7 @@ Public Class frmMachineDefinition
     ''' <remarks></remarks>
     Private Sub FeaturesChanged() Implements ITrackFeatures.FeaturesChanged
         ' Only acts in update mode.
-        If Not UpdateMode Then Exit Sub
+        If IsAddMode Then Exit Sub
 
     End Sub
 
@@ -407,7 +411,7 @@ Public Class frmMachineDefinition
 
         ' Update mode overwrites the loaded definition; otherwise a new record is created under
         ' the name typed.
-        If UpdateMode Then result = InternalSave() Else result = InternalSaveAs(txtMachineDefinition.Text)
+        If Not IsAddMode Then result = InternalSave() Else result = InternalSaveAs(txtMachineDefinition.Text)
 
         If Not result Then Return False
 
@@ -418,7 +422,7 @@ Public Class frmMachineDefinition
             .ChangeAgent = cmbUnderView.Text
             .NewValue = txtMachineDefinition.Text
             ' The event carries the ID of the row selected in the under-view list.
-            .ID = FindID(cmbUnderView, cmbUnderView.SelectedIndex)
+            .ID = cmbUnderView.SelectedValue
 
         End With
 

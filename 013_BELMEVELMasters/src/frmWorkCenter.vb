@@ -8,6 +8,8 @@ Partial Public Class frmWorkCenter
     ''' True once the name typed matches an existing work centre in the under-view list.
     ''' </summary>
     Private ItemInList As Boolean
+    ''' <summary>True after a new entry is saved, until the under-view list is refilled.</summary>
+    Private NewAndDirty As Boolean
 
     ''' <summary>
     ''' The record being edited. It is replaced whenever a positive ID is selected, and every
@@ -95,7 +97,7 @@ Partial Public Class frmWorkCenter
         Dim dt As DataTable
         Dim m As IMachine
 
-        dt = getDataTableFromSQLCommand("SELECT DISTINCT mdl_code FROM Machine ")
+        dt = New DBMisc().GetDataTableSQL("SELECT DISTINCT mdl_code FROM Machine ")
 
         ' The key is cleared first so it can be set on the added column at the end.
         dt.PrimaryKey = Nothing
