@@ -148,19 +148,28 @@ Public MustInherit Class BaseSmartListItem
     ''' </summary>
     Public Overridable ReadOnly Property ColumnLayouts() As System.Collections.Generic.List(Of Reports.ColumnLayout) Implements Reports.ISmartListReport.ColumnLayouts
         Get
-            Dim layouts As New System.Collections.Generic.List(Of Reports.ColumnLayout)
-            If VisibleColumns Is Nothing Then Return layouts
-            For i As Integer = 0 To VisibleColumns.Count - 1
-                Dim layout As New Reports.ColumnLayout With {.ColumnName = VisibleColumns(i), .VisibleIndex = i}
-                If SortedColumns IsNot Nothing Then
-                    Dim k As Integer = SortedColumns.FindIndex(Function(s) s.ColumnName = layout.ColumnName)
-                    If k >= 0 Then layout.SortOrderEnum = SortedColumns(k).SortOrder : layout.SortIndex = k
-                End If
-                layouts.Add(layout)
-            Next
-            Return layouts
+            Return BuildColumnLayouts(VisibleColumns, SortedColumns)
         End Get
     End Property
+
+    ''' <summary>
+    ''' One layout per visible column, in order, with the direction and position of its entry in
+    ''' the sorted columns; empty without visible columns. PurchaseOrderAnalysis, which implements
+    ''' the interface directly, lays out its columns the same way.
+    ''' </summary>
+    Friend Shared Function BuildColumnLayouts(ByVal visibleColumns As System.Collections.Generic.List(Of String), ByVal sortedColumns As System.Collections.Generic.List(Of Reports.SortInfo)) As System.Collections.Generic.List(Of Reports.ColumnLayout)
+        Dim layouts As New System.Collections.Generic.List(Of Reports.ColumnLayout)
+        If visibleColumns Is Nothing Then Return layouts
+        For i As Integer = 0 To visibleColumns.Count - 1
+            Dim layout As New Reports.ColumnLayout With {.ColumnName = visibleColumns(i), .VisibleIndex = i}
+            If sortedColumns IsNot Nothing Then
+                Dim k As Integer = sortedColumns.FindIndex(Function(s) s.ColumnName = layout.ColumnName)
+                If k >= 0 Then layout.SortOrderEnum = sortedColumns(k).SortOrder : layout.SortIndex = k
+            End If
+            layouts.Add(layout)
+        Next
+        Return layouts
+    End Function
 
     Public Overridable ReadOnly Property SortColumn1() As Object Implements Reports.ISmartListReport.SortColumn1
         Get

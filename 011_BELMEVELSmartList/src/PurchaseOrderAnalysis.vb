@@ -134,17 +134,7 @@ Public Class PurchaseOrderAnalysis
     ''' </summary>
     Public Overridable ReadOnly Property ColumnLayouts() As System.Collections.Generic.List(Of Reports.ColumnLayout) Implements Reports.ISmartListReport.ColumnLayouts
         Get
-            Dim layouts As New System.Collections.Generic.List(Of Reports.ColumnLayout)
-            If VisibleColumns Is Nothing Then Return layouts
-            For i As Integer = 0 To VisibleColumns.Count - 1
-                Dim layout As New Reports.ColumnLayout With {.ColumnName = VisibleColumns(i), .VisibleIndex = i}
-                If SortedColumns IsNot Nothing Then
-                    Dim k As Integer = SortedColumns.FindIndex(Function(s) s.ColumnName = layout.ColumnName)
-                    If k >= 0 Then layout.SortOrderEnum = SortedColumns(k).SortOrder : layout.SortIndex = k
-                End If
-                layouts.Add(layout)
-            Next
-            Return layouts
+            Return BaseSmartListItem.BuildColumnLayouts(VisibleColumns, SortedColumns)
         End Get
     End Property
 
