@@ -481,9 +481,40 @@ Public Class AccountingAllocation
         Return Nothing
     End Function
 
-    Friend Function GetSQL() As String
-        Return Nothing
+    ''' <summary>
+    ''' The save batch of the entry's bill-wise, tax bill and cost category (with cost centre)
+    ''' allocations, each row under the voucher and this entry's ledger.
+    ''' </summary>
+    Friend Function GetSQL() As SqlBatch
+        For Each child As BaseChildEntity In CType(List_BillAllocations, IEnumerable).Cast(Of BaseChildEntity)().Concat(CType(List_TaxBillAllocations, IEnumerable).Cast(Of BaseChildEntity)()).Concat(CType(List_CategoryAllocations, IEnumerable).Cast(Of BaseChildEntity)())
+            child.ParentVoucher = ParentVoucher
+        Next
+        Return CType(List_BillAllocations, BillAllocations).GetSQLString(LedgerID) + CType(List_TaxBillAllocations, TaxBillAllocations).GetSQLString(LedgerID) + CType(List_CategoryAllocations, CategoryAllocations).GetSQLString(1, 0, LedgerID)
     End Function
+
+    ''' <summary>
+    ''' Reads the entry's saved bill-wise, tax bill and cost category (with cost centre) allocations
+    ''' of the voucher with that ID (the rows GetSQL writes).
+    ''' </summary>
+    Friend Sub LoadAllocations(ByVal vouchersID As Integer)
+        Dim key As New Dictionary(Of String, Object) From {{"@VouchersID", vouchersID}, {"@LedgerID", LedgerID}}
+        Dim rows As Func(Of String, DataRowCollection) = Function(table) TPLUSPLUS.DB.FillDataSet("SELECT * FROM " & table & " WHERE VouchersID = @VouchersID AND LedgerID = @LedgerID ORDER BY 1", key).Tables(0).Rows
+        Dim value As Func(Of DataRow, String, Object) = Function(r, column) If(IsDBNull(r(column)), Nothing, r(column))
+        For Each r As DataRow In rows("BillAllocations")
+            List_BillAllocations.Add(New BillAllocation With {.Name = CStr(value(r, "Name")), .BillType = CType(CInt(value(r, "BillType")), eBillType), .BillCreditPeriod = CStr(value(r, "BillCreditPeriod")), .Amount = CDec(value(r, "Amount")), .BillDate = CDate(value(r, "BillDate")), .ForexAmount = CDec(value(r, "ForexAmount"))})
+        Next
+        For Each r As DataRow In rows("TaxBillAllocations")
+            List_TaxBillAllocations.Add(New TaxBillAllocation With {.Name = CStr(value(r, "Name")), .BillType = CType(CInt(value(r, "BillType")), eBillType), .CreditPeriodString = CStr(value(r, "CreditPeriod")), .Amount = CDec(value(r, "Amount"))})
+        Next
+        Dim centres As DataRowCollection = rows("CostCentreAllocation")
+        For Each r As DataRow In rows("CategoryAllocations")
+            Dim ca As New CategoryAllocation With {.Category = CStr(value(r, "Category")), .CategoryID = CInt(value(r, "CategoryID")), .Description = CStr(value(r, "Description")), .TrackNegative = CBool(value(r, "TrackNegative")), .IsNormalCalculationsSet = CBool(value(r, "IsNormalCalculationsSet"))}
+            For Each c As DataRow In centres
+                If CInt(value(c, "CategoryID")) = ca.CategoryID Then ca.List_CostCentreAllocations.Add(New CostCentreAllocation With {.CategoryID = ca.CategoryID, .ID = CInt(value(c, "ID")), .Name = CStr(value(c, "Name")), .Amount = CDec(value(c, "Amount")), .DeemedPositive = CBool(value(c, "DeemedPositive")), .IsNormalCalculationsSet = CBool(value(c, "IsNormalCalculationsSet"))})
+            Next
+            List_CategoryAllocations.Add(ca)
+        Next
+    End Sub
 
     Private Function SaveToVoucherINSQL() As String
         Return Nothing

@@ -17,6 +17,7 @@ Public Class AccountingAllocations
         For Each acctAlloc As AccountingAllocation In Items
 
             sqlString += SqlBatch.Format(DRADERELQueries.ACCTALLOC, acctAlloc.VouchersID, acctAlloc.ID, acctAlloc.LedgerID, acctAlloc.Amount, acctAlloc.IsNormalCalculationSet, acctAlloc.IsDeemedPositive) + Environment.NewLine
+            sqlString += acctAlloc.GetSQL()
 
         Next
 

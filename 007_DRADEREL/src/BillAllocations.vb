@@ -19,12 +19,12 @@ Public Class BillAllocations
     End Function
 
     Friend Sub Save(ByVal VoucherID As Int32, ByVal VouchersID As Int32, ByVal LedgerID As Int32)
-        TPLUSPLUS.DB.ExecuteNonQuery(GetSQLString())
+        TPLUSPLUS.DB.ExecuteNonQuery(GetSQLString(LedgerID))
     End Sub
-    Friend Function GetSQLString() As SqlBatch
+    Friend Function GetSQLString(Optional ByVal LedgerID As Int32 = 0) As SqlBatch
         Dim sqlString As New SqlBatch
         For Each billalloc As BillAllocation In Items
-            sqlString += SqlBatch.Format(DRADERELQueries.BILLALLOC, billalloc.VouchersID, billalloc.Name, billalloc.BillType, billalloc.BillCreditPeriod, billalloc.BillCreditPeriod, billalloc.Amount, billalloc.BillDate, billalloc.ForexAmount) + Environment.NewLine
+            sqlString += SqlBatch.Format(DRADERELQueries.BILLALLOC, billalloc.VouchersID, billalloc.Name, billalloc.BillType, billalloc.BillCreditPeriod, billalloc.BillCreditPeriod, billalloc.Amount, billalloc.BillDate, billalloc.ForexAmount, LedgerID) + Environment.NewLine
         Next
         Return sqlString
     End Function

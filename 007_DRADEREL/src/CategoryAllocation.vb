@@ -47,6 +47,7 @@ Public Class CategoryAllocation : Inherits BaseChildEntity : Implements ICategor
 
     Public ReadOnly Property List_CostCentreAllocations As ICostCentreAllocations Implements ICategoryAllocation.List_CostCentreAllocations
         Get
+            If mLIST_COSTCENTREALLOCATIONS Is Nothing Then mLIST_COSTCENTREALLOCATIONS = New CostCentreAllocations
             Return mLIST_COSTCENTREALLOCATIONS
         End Get
     End Property
@@ -117,8 +118,15 @@ Public Class CategoryAllocation : Inherits BaseChildEntity : Implements ICategor
 
     End Function
 
-    Friend Function GetSQL(ByVal CurrencyID As Integer, ByVal ConversionRate As Decimal) As String
-
+    ''' <summary>
+    ''' The save batch of the category's cost-centre split, each row under this category and voucher.
+    ''' </summary>
+    Friend Function GetSQL(ByVal CurrencyID As Integer, ByVal ConversionRate As Decimal, Optional ByVal LedgerID As Integer = 0) As SqlBatch
+        For Each cc As CostCentreAllocation In List_CostCentreAllocations
+            cc.ParentVoucher = ParentVoucher
+            cc.CategoryID = CategoryID
+        Next
+        Return CType(List_CostCentreAllocations, CostCentreAllocations).GetSQLString(CurrencyID, ConversionRate, LedgerID)
     End Function
 
 #End Region

@@ -23,10 +23,11 @@ Public Class CategoryAllocations
         DB.ExecuteNonQuery(GetSQLString(CurrencyID, ConversionRate))
     End Sub
 
-    Friend Function GetSQLString(Optional ByVal CurrencyID As Int32 = 1, Optional ByVal ConversionRate As Decimal = 0) As SqlBatch
+    Friend Function GetSQLString(Optional ByVal CurrencyID As Int32 = 1, Optional ByVal ConversionRate As Decimal = 0, Optional ByVal LedgerID As Int32 = 0) As SqlBatch
         Dim sqlString As New SqlBatch
         For Each ca As CategoryAllocation In Items
-            sqlString += SqlBatch.Format(DRADERELQueries.VOUCHERCATEGORY, ca.VouchersID, ca.Category, ca.Description, ca.TrackNegative, CurrencyID, ConversionRate, ca.IsNormalCalculationsSet) + Environment.NewLine
+            sqlString += SqlBatch.Format(DRADERELQueries.VOUCHERCATEGORY, ca.VouchersID, ca.Category, ca.Description, ca.TrackNegative, CurrencyID, ConversionRate, ca.IsNormalCalculationsSet, LedgerID, ca.CategoryID) + Environment.NewLine
+            sqlString += ca.GetSQL(CurrencyID, ConversionRate, LedgerID)
         Next
         Return sqlString
     End Function

@@ -29,10 +29,10 @@ Public Class CostCentreAllocations
         DB.ExecuteNonQuery(GetSQLString(CurrencyID, ConversionRate))
     End Sub
 
-    Friend Function GetSQLString(ByVal CurrencyID As Int32, ByVal ConversionRate As Decimal) As SqlBatch
+    Friend Function GetSQLString(ByVal CurrencyID As Int32, ByVal ConversionRate As Decimal, Optional ByVal LedgerID As Int32 = 0) As SqlBatch
         Dim sqlString As New SqlBatch
         For Each ccAlloc As CostCentreAllocation In Items
-            sqlString += SqlBatch.Format(DRADERELQueries.CCALLOC, ccAlloc.CategoryID, ccAlloc.VouchersID, ccAlloc.ID, ccAlloc.Amount, CurrencyID, ConversionRate, ccAlloc.DeemedPositive, ccAlloc.IsNormalCalculationsSet) + Environment.NewLine
+            sqlString += SqlBatch.Format(DRADERELQueries.CCALLOC, ccAlloc.CategoryID, ccAlloc.VouchersID, ccAlloc.ID, ccAlloc.Amount, CurrencyID, ConversionRate, ccAlloc.DeemedPositive, ccAlloc.IsNormalCalculationsSet, LedgerID, ccAlloc.Name) + Environment.NewLine
         Next
 
         Return sqlString

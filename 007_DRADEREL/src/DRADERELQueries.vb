@@ -11,20 +11,20 @@ Public Module DRADERELQueries
     ''' <summary>@p0 VouchersID, @p1 address line, @p2 index.</summary>
     Public Const VOUCHERADDRESS As String = "INSERT INTO VoucherAddress (VouchersID, Address, [Index]) VALUES (@p0, @p1, @p2)"
 
-    ''' <summary>@p0 VouchersID, @p1 bill name, @p2 bill type, @p3 credit period, @p5 amount, @p6 bill date, @p7 forex amount.</summary>
-    Public Const BILLALLOC As String = "INSERT INTO BillAllocations (VouchersID, Name, BillType, BillCreditPeriod, Amount, BillDate, ForexAmount) VALUES (@p0, @p1, @p2, @p3, @p5, @p6, @p7)"
+    ''' <summary>@p0 VouchersID, @p1 bill name, @p2 bill type, @p3 credit period, @p5 amount, @p6 bill date, @p7 forex amount, @p8 LedgerID (the entry's ledger).</summary>
+    Public Const BILLALLOC As String = "INSERT INTO BillAllocations (VouchersID, Name, BillType, BillCreditPeriod, Amount, BillDate, ForexAmount, LedgerID) VALUES (@p0, @p1, @p2, @p3, @p5, @p6, @p7, @p8)"
 
-    ''' <summary>@p0 VouchersID, @p1 bill name, @p2 bill type, @p3 credit period, @p4 amount.</summary>
-    Public Const BILLTAXALLOC As String = "INSERT INTO TaxBillAllocations (VouchersID, Name, BillType, CreditPeriod, Amount) VALUES (@p0, @p1, @p2, @p3, @p4)"
+    ''' <summary>@p0 VouchersID, @p1 bill name, @p2 bill type, @p3 credit period, @p4 amount, @p5 LedgerID (the entry's ledger).</summary>
+    Public Const BILLTAXALLOC As String = "INSERT INTO TaxBillAllocations (VouchersID, Name, BillType, CreditPeriod, Amount, LedgerID) VALUES (@p0, @p1, @p2, @p3, @p4, @p5)"
 
     ''' <summary>@p0 VouchersID, @p1 address line, @p2 index.</summary>
     Public Const BUYERADDRESS As String = "INSERT INTO VoucherBuyerAddress (VouchersID, Address, [Index]) VALUES (@p0, @p1, @p2)"
 
-    ''' <summary>@p0 VouchersID, @p1 category, @p2 description, @p3 TrackNegative, @p4 CurrencyID, @p5 ConversionRate, @p6 IsNormalCalculationsSet.</summary>
-    Public Const VOUCHERCATEGORY As String = "INSERT INTO CategoryAllocations (VouchersID, Category, Description, TrackNegative, CurrencyID, ConversionRate, IsNormalCalculationsSet) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6)"
+    ''' <summary>@p0 VouchersID, @p1 category, @p2 description, @p3 TrackNegative, @p4 CurrencyID, @p5 ConversionRate, @p6 IsNormalCalculationsSet, @p7 LedgerID (the entry's ledger), @p8 CategoryID.</summary>
+    Public Const VOUCHERCATEGORY As String = "INSERT INTO CategoryAllocations (VouchersID, Category, Description, TrackNegative, CurrencyID, ConversionRate, IsNormalCalculationsSet, LedgerID, CategoryID) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8)"
 
-    ''' <summary>@p0 CategoryID, @p1 VouchersID, @p2 ID, @p3 Amount, @p4 CurrencyID, @p5 ConversionRate, @p6 DeemedPositive, @p7 IsNormalCalculationsSet.</summary>
-    Public Const CCALLOC As String = "INSERT INTO CostCentreAllocation (CategoryID, VouchersID, ID, Amount, CurrencyID, ConversionRate, DeemedPositive, IsNormalCalculationsSet) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7)"
+    ''' <summary>@p0 CategoryID, @p1 VouchersID, @p2 ID, @p3 Amount, @p4 CurrencyID, @p5 ConversionRate, @p6 DeemedPositive, @p7 IsNormalCalculationsSet, @p8 LedgerID (the entry's ledger), @p9 cost centre name.</summary>
+    Public Const CCALLOC As String = "INSERT INTO CostCentreAllocation (CategoryID, VouchersID, ID, Amount, CurrencyID, ConversionRate, DeemedPositive, IsNormalCalculationsSet, LedgerID, Name) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9)"
 
     ''' <summary>@p0 InventoryID, @p1 from date, @p2 to date, @p3 description, @p4 code.</summary>
     Public Const EXCISEALLOC As String = "INSERT INTO ExciseAllocations (InventoryID, FromDate, ToDate, Description, Code) VALUES (@p0, @p1, @p2, @p3, @p4);"

@@ -12,14 +12,14 @@ Public Class TaxBillAllocations
     End Function
 
     Friend Sub Save(ByVal VoucherID As Int32, ByVal LedgerID As Int32)
-        TPLUSPLUS.DB.ExecuteNonQuery(GetSQLString())
+        TPLUSPLUS.DB.ExecuteNonQuery(GetSQLString(LedgerID))
     End Sub
 
-    Friend Function GetSQLString() As SqlBatch
+    Friend Function GetSQLString(Optional ByVal LedgerID As Int32 = 0) As SqlBatch
         Dim Sqlstring As New SqlBatch
         For Each TaxBillAlloc As TaxBillAllocation In Items
             Sqlstring += SqlBatch.Format(DRADERELQueries.BILLTAXALLOC, TaxBillAlloc.VouchersID, TaxBillAlloc.Name, TaxBillAlloc.BillType,
-                        TaxBillAlloc.CreditPeriodString, TaxBillAlloc.Amount) + Environment.NewLine
+                        TaxBillAlloc.CreditPeriodString, TaxBillAlloc.Amount, LedgerID) + Environment.NewLine
         Next
         Return Sqlstring
     End Function

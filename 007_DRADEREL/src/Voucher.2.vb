@@ -108,6 +108,11 @@ Public Class Voucher
     Private _IsItemInvoice As Boolean
 
     Private m_View As IVoucherView
+
+    ''' <summary>
+    ''' Removes a voucher's saved lines and their allocations (@p0 VouchersID).
+    ''' </summary>
+    Private Const DeleteLinesSQL As String = "DELETE FROM AccountingAllocations WHERE VouchersID = @p0; DELETE FROM BillAllocations WHERE VouchersID = @p0; DELETE FROM TaxBillAllocations WHERE VouchersID = @p0; DELETE FROM CategoryAllocations WHERE VouchersID = @p0; DELETE FROM CostCentreAllocation WHERE VouchersID = @p0"
     Private m_Updating As Boolean
 
     ''' <summary>
@@ -1804,6 +1809,7 @@ Public Class Voucher
             aa.Amount = CDec(line("Amount"))
             aa.IsDeemedPositive = CBool(line("DeemedPositive"))
             aa.IsNormalCalculationSet = CBool(line("IsNormalCalculationSet"))
+            aa.LoadAllocations(id)
             v.GetAccountingAllocations().Add(aa)
         Next
         v.EndUpdate()
@@ -2200,7 +2206,7 @@ Public Overrides Sub Delete() Implements IVoucher.Delete
             values.Add(GetType(Voucher).GetProperty(HeaderColumns(i, 1)).GetValue(Me, Nothing))
         Next
         Dim sql As SqlBatch = SqlBatch.Format("UPDATE Vouchers SET " & columns & " WHERE VouchersID = @p0", values.ToArray()) + Environment.NewLine
-        sql += SqlBatch.Format("DELETE FROM AccountingAllocations WHERE VouchersID = @p0", ID) + Environment.NewLine
+        sql += SqlBatch.Format(DeleteLinesSQL, ID) + Environment.NewLine
         For Each aa As AccountingAllocation In GetAccountingAllocations()
             aa.ParentVoucher = Me
         Next
@@ -2211,7 +2217,7 @@ Public Overrides Sub Delete() Implements IVoucher.Delete
     ''' Deletes the voucher's lines and its Vouchers row in one transaction; True when done.
     ''' </summary>
     Private Function DeleteSQL(ByVal bUpdateVoucherNumbers As Boolean) As Boolean
-        Return ClsCommon.ExecNonQueryTran(ClsEventLogger.GetEventDetails(SqlBatch.Format("DELETE FROM AccountingAllocations WHERE VouchersID = @p0" & Environment.NewLine & "DELETE FROM Vouchers WHERE VouchersID = @p0", ID)))
+        Return ClsCommon.ExecNonQueryTran(ClsEventLogger.GetEventDetails(SqlBatch.Format(DeleteLinesSQL & Environment.NewLine & "DELETE FROM Vouchers WHERE VouchersID = @p0", ID)))
     End Function
 
 

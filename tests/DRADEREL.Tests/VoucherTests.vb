@@ -47,6 +47,29 @@ Public Class VoucherTests
     End Sub
 
     <Fact>
+    Public Sub BillAndCostCentreAllocationsAreSavedAndLoadedBackUnderTheirLine()
+        Dim j As Journal = NewJournal(1500D, 1500D)
+        Dim debit As AccountingAllocation = CType(j.LIST_ACCOUNTINGALLOCATIONS(0), AccountingAllocation)
+        debit.List_BillAllocations.Add(New BillAllocation With {.Name = "INV-7", .BillType = eBillType.AgstRef, .Amount = 1500D, .BillDate = New Date(2026, 12, 1)})
+        Dim category As New CategoryAllocation With {.Category = "Branches", .CategoryID = 3}
+        category.List_CostCentreAllocations.Add(New CostCentreAllocation With {.Name = "Pune", .Amount = 1000D})
+        category.List_CostCentreAllocations.Add(New CostCentreAllocation With {.Name = "Delhi", .Amount = 500D})
+        debit.List_CategoryAllocations.Add(category)
+        j.Save()
+        j.Save()
+
+        Dim lines As IAccountingAllocations = CType(Voucher.GetVoucher(j.PrimaryKeyID), Journal).LIST_ACCOUNTINGALLOCATIONS
+
+        Dim bill As IBillAllocation = Assert.Single(lines(0).List_BillAllocations)
+        Assert.Equal("INV-7:AgstRef:1500.00:2026-12-01", bill.Name & ":" & bill.BillType.ToString() & ":" & bill.Amount.ToString("0.00") & ":" & bill.BillDate.ToString("yyyy-MM-dd"))
+        Dim loadedCategory As ICategoryAllocation = Assert.Single(lines(0).List_CategoryAllocations)
+        Assert.Equal("Branches", loadedCategory.Category)
+        Assert.Equal(New String() {"Pune:1000.00", "Delhi:500.00"}, loadedCategory.List_CostCentreAllocations.Cast(Of ICostCentreAllocation)().Select(Function(c) c.Name & ":" & c.Amount.ToString("0.00")).ToArray())
+        Assert.Empty(lines(1).List_BillAllocations)
+        Assert.Empty(lines(1).List_CategoryAllocations)
+    End Sub
+
+    <Fact>
     Public Sub SavingAgainReplacesTheLinesSavedBefore()
         Dim j As Journal = NewJournal(1500D, 1500D)
         j.Save()

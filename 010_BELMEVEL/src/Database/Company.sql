@@ -791,3 +791,18 @@ CREATE TABLE StockGroup (
     ParentID int NULL
 )
 GO
+
+-- The entry (its ledger) a line's allocations belong to, and the cost category and cost centre
+-- names (007 DRADERELQueries BILLALLOC, BILLTAXALLOC, VOUCHERCATEGORY, CCALLOC; Voucher.GetVoucher).
+ALTER TABLE BillAllocations ADD LedgerID int NULL
+GO
+ALTER TABLE TaxBillAllocations ADD LedgerID int NULL
+GO
+ALTER TABLE CategoryAllocations ADD LedgerID int NULL
+GO
+ALTER TABLE CategoryAllocations ADD CategoryID int NULL
+GO
+ALTER TABLE CostCentreAllocation ADD LedgerID int NULL
+GO
+ALTER TABLE CostCentreAllocation ADD Name nvarchar(255) NULL
+GO
