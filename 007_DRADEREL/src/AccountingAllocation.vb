@@ -482,19 +482,26 @@ Public Class AccountingAllocation
     End Function
 
     ''' <summary>
-    ''' The save batch of the entry's bill-wise, tax bill and cost category (with cost centre)
-    ''' allocations, each row under the voucher and this entry's ledger.
+    ''' The save batch of the entry's inventory (with batch and serial number), bill-wise, tax bill
+    ''' and cost category (with cost centre) allocations, each row under the voucher and this
+    ''' entry's ledger.
     ''' </summary>
     Friend Function GetSQL() As SqlBatch
         For Each child As BaseChildEntity In CType(List_BillAllocations, IEnumerable).Cast(Of BaseChildEntity)().Concat(CType(List_TaxBillAllocations, IEnumerable).Cast(Of BaseChildEntity)()).Concat(CType(List_CategoryAllocations, IEnumerable).Cast(Of BaseChildEntity)())
             child.ParentVoucher = ParentVoucher
         Next
-        Return CType(List_BillAllocations, BillAllocations).GetSQLString(LedgerID) + CType(List_TaxBillAllocations, TaxBillAllocations).GetSQLString(LedgerID) + CType(List_CategoryAllocations, CategoryAllocations).GetSQLString(1, 0, LedgerID)
+        For Each inv As InventoryAllocation In List_InventoryAllocations
+            inv.ParentVoucher = ParentVoucher
+            inv.LedgerID = LedgerID
+            inv.ID = List_InventoryAllocations.IndexOf(inv) + 1
+        Next
+        Return CType(List_InventoryAllocations, InventoryAllocations).GetSQLString() + CType(List_BillAllocations, BillAllocations).GetSQLString(LedgerID) + CType(List_TaxBillAllocations, TaxBillAllocations).GetSQLString(LedgerID) + CType(List_CategoryAllocations, CategoryAllocations).GetSQLString(1, 0, LedgerID)
     End Function
 
     ''' <summary>
-    ''' Reads the entry's saved bill-wise, tax bill and cost category (with cost centre) allocations
-    ''' of the voucher with that ID (the rows GetSQL writes).
+    ''' Reads the entry's saved inventory (with batch and serial number), bill-wise, tax bill and
+    ''' cost category (with cost centre) allocations of the voucher with that ID (the rows GetSQL
+    ''' writes).
     ''' </summary>
     Friend Sub LoadAllocations(ByVal vouchersID As Integer)
         Dim key As New Dictionary(Of String, Object) From {{"@VouchersID", vouchersID}, {"@LedgerID", LedgerID}}
@@ -505,6 +512,20 @@ Public Class AccountingAllocation
         Next
         For Each r As DataRow In rows("TaxBillAllocations")
             List_TaxBillAllocations.Add(New TaxBillAllocation With {.Name = CStr(value(r, "Name")), .BillType = CType(CInt(value(r, "BillType")), eBillType), .CreditPeriodString = CStr(value(r, "CreditPeriod")), .Amount = CDec(value(r, "Amount"))})
+        Next
+        Dim batches As DataRowCollection = rows("BatchAllocations")
+        Dim serials As DataRowCollection = TPLUSPLUS.DB.FillDataSet("SELECT S.BatchAllocationsID, S.Name FROM BatchSerialNumbers S INNER JOIN BatchAllocations B ON S.BatchAllocationsID = B.BatchAllocationsID WHERE B.VouchersID = @VouchersID AND B.LedgerID = @LedgerID ORDER BY S.BatchSerialNumbersID", key).Tables(0).Rows
+        For Each r As DataRow In rows("InventoryAllocation")
+            Dim inv As New InventoryAllocation With {.ID = CInt(value(r, "ID")), .LedgerID = LedgerID, .StockItemID = CInt(value(r, "StockItemsID")), .Quantity = CDec(value(r, "Quantity")), .Rate = CDec(value(r, "Rate")), .Amount = CDec(value(r, "Amount")), .ReferenceID = CInt(value(r, "ReferenceID")), .ReferenceAllocation = CInt(value(r, "ReferenceAllocation")), .AdditionalCost = CDec(value(r, "AdditionalCost")), .Taxclassification = CInt(value(r, "VatClassification"))}
+            For Each b As DataRow In batches
+                If CInt(value(b, "InventoryID")) <> inv.ID Then Continue For
+                Dim batch As New BatchAllocation With {.BatchName = CStr(value(b, "BatchName")), .GodownName = CStr(value(b, "GodownName")), .Quantity = CDec(value(b, "Quantity")), .Rate = CDec(value(b, "Rate")), .Amount = CDec(value(b, "Amount"))}
+                For Each s As DataRow In serials
+                    If CInt(s("BatchAllocationsID")) = CInt(b("BatchAllocationsID")) Then CType(batch.List_SerialNo, SerialNumbers).Add(New SerialNumber(CStr(value(s, "Name"))))
+                Next
+                inv.List_BatchAllocations.Add(batch)
+            Next
+            List_InventoryAllocations.Add(inv)
         Next
         Dim centres As DataRowCollection = rows("CostCentreAllocation")
         For Each r As DataRow In rows("CategoryAllocations")

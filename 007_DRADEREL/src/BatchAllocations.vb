@@ -29,8 +29,16 @@ Public Class BatchAllocations
 
     End Sub
 
-    Friend Function GetSQLString() As String
-
+    ''' <summary>
+    ''' The save batch of the batch lines of one item line, each followed by its serial numbers.
+    ''' </summary>
+    Friend Function GetSQLString(ByVal VouchersID As Int32, ByVal LedgerID As Int32, ByVal InventoryID As Int32) As SqlBatch
+        Dim sqlString As New SqlBatch
+        For Each batch As BatchAllocation In Items
+            sqlString += SqlBatch.Format(DRADERELQueries.BATCHALLOC, VouchersID, LedgerID, InventoryID, batch.BatchName, batch.GodownName, batch.Quantity, batch.Rate, batch.Amount) + Environment.NewLine
+            sqlString += CType(batch.List_SerialNo, SerialNumbers).GetSQLString(VouchersID)
+        Next
+        Return sqlString
     End Function
 
     Public Shared Operator =(ByVal V1 As BatchAllocations, ByVal V2 As BatchAllocations) As Boolean

@@ -32,8 +32,11 @@ Public Module DRADERELQueries
     ''' <summary>@p0 LedgerID, @p1 VouchersID, @p2 ID, @p3 bill type, @p4 name, @p5 amount.</summary>
     Public Const INTERESTCOLLECTION As String = "INSERT INTO InterestCollections (LedgerID, VouchersID, ID, BillType, Name, Amount) VALUES (@p0, @p1, @p2, @p3, @p4, @p5)"
 
-    ''' <summary>@p0 LedgerID, @p1 VouchersID, @p2 ID, @p3 ReferenceID, @p4 Amount, @p5 batch lines, @p6 accounting lines, @p7 VAT classification, @p8 ReferenceAllocation, @p9 AdditionalCost.</summary>
-    Public Const INVENTORYALLOC As String = "INSERT INTO InventoryAllocation (LedgerID, VouchersID, ID, ReferenceID, Amount, BatchAllocationsCount, AccountingAllocationsCount, VatClassification, ReferenceAllocation, AdditionalCost) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9)"
+    ''' <summary>@p0 LedgerID, @p1 VouchersID, @p2 ID, @p3 ReferenceID, @p4 Amount, @p5 batch lines, @p6 accounting lines, @p7 VAT classification, @p8 ReferenceAllocation, @p9 AdditionalCost, @p10 StockItemsID, @p11 Quantity, @p12 Rate.</summary>
+    Public Const INVENTORYALLOC As String = "INSERT INTO InventoryAllocation (LedgerID, VouchersID, ID, ReferenceID, Amount, BatchAllocationsCount, AccountingAllocationsCount, VatClassification, ReferenceAllocation, AdditionalCost, StockItemsID, Quantity, Rate) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12)"
+
+    ''' <summary>@p0 VouchersID, @p1 LedgerID (the entry's ledger), @p2 InventoryID (the item line's ID), @p3 batch, @p4 godown, @p5 Quantity, @p6 Rate, @p7 Amount.</summary>
+    Public Const BATCHALLOC As String = "INSERT INTO BatchAllocations (VouchersID, LedgerID, InventoryID, BatchName, GodownName, Quantity, Rate, Amount) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7)"
 
     ''' <summary>@p0 VouchersID, @p1 delivery note, @p2 index.</summary>
     Public Const INVOICEDELNOTES As String = "INSERT INTO InvoiceDelNotes (VouchersID, ShipDeliveryNote, [Index]) VALUES (@p0, @p1, @p2)"
@@ -47,8 +50,8 @@ Public Module DRADERELQueries
     ''' <summary>@p0 VouchersID, @p1 order terms, @p2 index.</summary>
     Public Const ORDERTERMS As String = "INSERT INTO VouchersOrdTerms (VouchersID, OrderTerms, [Index]) VALUES (@p0, @p1, @p2)"
 
-    ''' <summary>@p0 ID, @p1 serial number, @p2 index.</summary>
-    Public Const SERIALNUMBER As String = "INSERT INTO BatchSerialNumbers (ID, Name, [Index]) VALUES (@p0, @p1, @p2)"
+    ''' <summary>@p0 ID, @p1 serial number, @p2 index, @p3 VouchersID: under the voucher's batch line saved last.</summary>
+    Public Const SERIALNUMBER As String = "INSERT INTO BatchSerialNumbers (ID, Name, [Index], BatchAllocationsID) SELECT @p0, @p1, @p2, MAX(BatchAllocationsID) FROM BatchAllocations WHERE VouchersID = @p3"
 
     ''' <summary>@p0 the user's description.</summary>
     Public Const USERDESCRIPTION As String = "INSERT INTO UserDescriptions (UserDescription) VALUES (@p0)"

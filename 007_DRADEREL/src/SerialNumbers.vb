@@ -33,10 +33,10 @@ Public Class SerialNumbers
         Next
     End Sub
 
-    Friend Function GetSQLString() As SqlBatch
+    Friend Function GetSQLString(Optional ByVal VouchersID As Int32 = 0) As SqlBatch
         Dim sqlString As New SqlBatch
         For Each sl As SerialNumber In Items
-            sqlString += SqlBatch.Format(DRADERELQueries.SERIALNUMBER, sl.ID, sl.Name, sl.Index) + Environment.NewLine
+            sqlString += SqlBatch.Format(DRADERELQueries.SERIALNUMBER, sl.ID, sl.Name, sl.Index, VouchersID) + Environment.NewLine
         Next
         Return sqlString
     End Function

@@ -112,7 +112,7 @@ Public Class Voucher
     ''' <summary>
     ''' Removes a voucher's saved lines and their allocations (@p0 VouchersID).
     ''' </summary>
-    Private Const DeleteLinesSQL As String = "DELETE FROM AccountingAllocations WHERE VouchersID = @p0; DELETE FROM BillAllocations WHERE VouchersID = @p0; DELETE FROM TaxBillAllocations WHERE VouchersID = @p0; DELETE FROM CategoryAllocations WHERE VouchersID = @p0; DELETE FROM CostCentreAllocation WHERE VouchersID = @p0"
+    Private Const DeleteLinesSQL As String = "DELETE FROM AccountingAllocations WHERE VouchersID = @p0; DELETE FROM BillAllocations WHERE VouchersID = @p0; DELETE FROM TaxBillAllocations WHERE VouchersID = @p0; DELETE FROM CategoryAllocations WHERE VouchersID = @p0; DELETE FROM CostCentreAllocation WHERE VouchersID = @p0; DELETE FROM InventoryAllocation WHERE VouchersID = @p0; DELETE FROM BatchSerialNumbers WHERE BatchAllocationsID IN (SELECT BatchAllocationsID FROM BatchAllocations WHERE VouchersID = @p0); DELETE FROM BatchAllocations WHERE VouchersID = @p0"
     Private m_Updating As Boolean
 
     ''' <summary>

@@ -47,7 +47,7 @@ Public Class VoucherTests
     End Sub
 
     <Fact>
-    Public Sub BillAndCostCentreAllocationsAreSavedAndLoadedBackUnderTheirLine()
+    Public Sub AnEntrysAllocationsAreSavedAndLoadedBackUnderIt()
         Dim j As Journal = NewJournal(1500D, 1500D)
         Dim debit As AccountingAllocation = CType(j.LIST_ACCOUNTINGALLOCATIONS(0), AccountingAllocation)
         debit.List_BillAllocations.Add(New BillAllocation With {.Name = "INV-7", .BillType = eBillType.AgstRef, .Amount = 1500D, .BillDate = New Date(2026, 12, 1)})
@@ -55,6 +55,13 @@ Public Class VoucherTests
         category.List_CostCentreAllocations.Add(New CostCentreAllocation With {.Name = "Pune", .Amount = 1000D})
         category.List_CostCentreAllocations.Add(New CostCentreAllocation With {.Name = "Delhi", .Amount = 500D})
         debit.List_CategoryAllocations.Add(category)
+        debit.List_TaxBillAllocations.Add(New TaxBillAllocation With {.Name = "TDS-7", .Amount = 150D})
+        Dim item As New InventoryAllocation With {.StockItemID = 4, .Quantity = 2D, .Rate = 750D, .Amount = 1500D}
+        Dim batch As New BatchAllocation With {.BatchName = "B-12", .GodownName = "Main", .Quantity = 2D}
+        CType(batch.List_SerialNo, SerialNumbers).Add(New SerialNumber("SN-1"))
+        CType(batch.List_SerialNo, SerialNumbers).Add(New SerialNumber("SN-2"))
+        item.List_BatchAllocations.Add(batch)
+        debit.List_InventoryAllocations.Add(item)
         j.Save()
         j.Save()
 
@@ -65,6 +72,12 @@ Public Class VoucherTests
         Dim loadedCategory As ICategoryAllocation = Assert.Single(lines(0).List_CategoryAllocations)
         Assert.Equal("Branches", loadedCategory.Category)
         Assert.Equal(New String() {"Pune:1000.00", "Delhi:500.00"}, loadedCategory.List_CostCentreAllocations.Cast(Of ICostCentreAllocation)().Select(Function(c) c.Name & ":" & c.Amount.ToString("0.00")).ToArray())
+        Dim taxBill As ITaxBillAllocation = Assert.Single(lines(0).List_TaxBillAllocations)
+        Assert.Equal("TDS-7:150.00", taxBill.Name & ":" & taxBill.Amount.ToString("0.00"))
+        Dim loadedItem As InventoryAllocation = CType(Assert.Single(lines(0).List_InventoryAllocations), InventoryAllocation)
+        Assert.Equal("4:2.00:750.00:1500.00", loadedItem.StockItemID & ":" & loadedItem.Quantity.ToString("0.00") & ":" & loadedItem.Rate.ToString("0.00") & ":" & loadedItem.Amount.ToString("0.00"))
+        Dim loadedBatch As IBatchAllocation = Assert.Single(loadedItem.List_BatchAllocations)
+        Assert.Equal("B-12:Main:2.00:SN-1,SN-2", loadedBatch.BatchName & ":" & loadedBatch.GodownName & ":" & loadedBatch.Quantity.ToString("0.00") & ":" & String.Join(",", loadedBatch.List_SerialNo.Cast(Of ISerialNumber)().Select(Function(n) n.Name)))
         Assert.Empty(lines(1).List_BillAllocations)
         Assert.Empty(lines(1).List_CategoryAllocations)
     End Sub

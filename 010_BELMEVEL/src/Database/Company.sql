@@ -792,8 +792,10 @@ CREATE TABLE StockGroup (
 )
 GO
 
--- The entry (its ledger) a line's allocations belong to, and the cost category and cost centre
--- names (007 DRADERELQueries BILLALLOC, BILLTAXALLOC, VOUCHERCATEGORY, CCALLOC; Voucher.GetVoucher).
+-- The entry (its ledger) a line's allocations belong to, the cost category and cost centre
+-- names, the item line's stock item, quantity and rate, and the batch lines of item lines with
+-- their serial numbers (007 DRADERELQueries BILLALLOC, BILLTAXALLOC, VOUCHERCATEGORY, CCALLOC,
+-- INVENTORYALLOC, BATCHALLOC, SERIALNUMBER; Voucher.GetVoucher; SerialNoValidations).
 ALTER TABLE BillAllocations ADD LedgerID int NULL
 GO
 ALTER TABLE TaxBillAllocations ADD LedgerID int NULL
@@ -805,4 +807,12 @@ GO
 ALTER TABLE CostCentreAllocation ADD LedgerID int NULL
 GO
 ALTER TABLE CostCentreAllocation ADD Name nvarchar(255) NULL
+GO
+ALTER TABLE InventoryAllocation ADD StockItemsID int NULL
+GO
+ALTER TABLE InventoryAllocation ADD Quantity decimal(18,4) NULL
+GO
+ALTER TABLE InventoryAllocation ADD Rate decimal(18,4) NULL
+GO
+CREATE TABLE BatchAllocations (BatchAllocationsID int IDENTITY(1,1) NOT NULL PRIMARY KEY, VouchersID int NULL, LedgerID int NULL, InventoryID int NULL, AccountingAllocationsID int NULL, BatchName nvarchar(255) NULL, GodownName nvarchar(255) NULL, Quantity decimal(18,4) NULL, Rate decimal(18,4) NULL, Amount decimal(18,4) NULL)
 GO
