@@ -167,6 +167,23 @@ Public MustInherit Class BaseView
     Protected Sub HasReadPermission()
     End Sub
 
+    ''' <summary>Opens a transaction scope for the view's work (closed by DBCommit or DBRollback).</summary>
+    Protected Sub DBStart()
+        MasterTransaction.BeginScope()
+    End Sub
+
+    Protected Sub DBCommit()
+        MasterTransaction.CommitScope()
+        MasterTransaction.EndScope()
+    End Sub
+
+    ''' <summary>Rolls the work back and passes the failure on.</summary>
+    Protected Sub DBRollback(ByVal ex As Exception)
+        MasterTransaction.RollbackScope()
+        MasterTransaction.EndScope()
+        Throw ex
+    End Sub
+
     ''' <summary>The error the view is handling now (inside a Catch, the one caught).</summary>
     Protected ReadOnly Property Exception() As Exception
         Get

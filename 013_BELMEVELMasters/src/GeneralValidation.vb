@@ -63,6 +63,10 @@ Class GeneralValidation
         If dt.Rows.Count = 0 Then Return Nothing
         If dt.Rows(0)(0).Equals(regenerateRemoteID(ID)) = False Then Return True
     End Function
+    ''' <summary>The RemoteID a record of this company with this key is given: its key and the company's key.</summary>
+    Private Shared Function regenerateRemoteID(ByVal ID As Integer) As String
+        Return CStr(ID) & Singleton.BELMEVELInstance.Company.Key
+    End Function
     Public Shared Function GetPrimaryKeyID(ByVal TableName As String, ByVal RemoteID As String, ByVal NameField As String, ByRef Name As String) As Integer
         Dim dt As DataTable
         Dim intTextId As Integer

@@ -2,6 +2,11 @@ Imports CipCrypt
 #Region "Class: VoucherClassGroup"
 <Serializable()> _
 Partial Public Class VoucherClassGroup : Inherits BaseChildEntity : Implements IVoucherClassGroup
+    ''' <summary>Validation failures, for the screen to show (field, message, value).</summary>
+    Public Event InvalidEntry(ByVal field As String, ByVal message As String, ByVal value As String)
+    Public Event RequiredFieldEmpty(ByVal field As String)
+    ''' <summary>The texts the validation events carry.</summary>
+    Private Shadows Class ErrorMessages : Inherits EntityErrorMessages : End Class
 #Region "Constructors"
     Public Sub New(ByVal _view As VoucherClassGroupView, ByVal row As DataRow)
         MyBase.New(_view, row)
@@ -243,6 +248,28 @@ End Class
 #Region "Class: VoucherClassLedger"
 <Serializable()> _
 Partial Public Class VoucherClassLedger : Inherits BaseChildEntity : Implements IVoucherClassLedger
+    ''' <summary>Validation failures, for the screen to show (field, message, value).</summary>
+    Public Event InvalidEntry(ByVal field As String, ByVal message As String, ByVal value As String)
+    Public Event RequiredFieldEmpty(ByVal field As String)
+    ''' <summary>The texts the validation events carry.</summary>
+    Private Shadows Class ErrorMessages : Inherits EntityErrorMessages : End Class
+    Public Event CustomError(ByVal title As String, ByVal message As String)
+
+    ''' <summary>The company settings the ledger's checks read: VAT applies when the company uses VAT.</summary>
+    Private NotInheritable Class Masters
+        Public ReadOnly Property VATApplicable() As Boolean
+            Get
+                Return BELMEVELInstance IsNot Nothing AndAlso BELMEVELInstance.Features IsNot Nothing AndAlso BELMEVELInstance.Features.UseIndianVAT
+            End Get
+        End Property
+    End Class
+
+    ''' <summary>The settings of the company the ledger's voucher type belongs to.</summary>
+    Private ReadOnly Property m_MasterParent() As Object
+        Get
+            Return New Masters()
+        End Get
+    End Property
 #Region "Constructors"
     Public Sub New(ByVal _view As VoucherClassLedgerView, ByVal row As DataRow)
         MyBase.New(_view, row)
@@ -734,6 +761,29 @@ Partial Public Class VoucherClassView : Inherits BaseChildView : Implements IVou
         Return CType(CreateEntity(), IVoucherClass)
     End Function
 #End Region
+
+    ''' <summary>The key of the voucher type whose classes the view holds.</summary>
+    Private ReadOnly Property m_Data() As Object
+        Get
+            If Owner Is Nothing Then Return 0
+            Return Owner.PrimaryKey
+        End Get
+    End Property
+
+    ''' <summary>The view of the voucher type that owns the classes.</summary>
+    Private ReadOnly Property OwnerView() As BaseView
+        Get
+            If Owner Is Nothing Then Return Nothing
+            Return Owner.mView
+        End Get
+    End Property
+
+    ''' <summary>The first class of the voucher type with this key (Nothing when it has none).</summary>
+    Public Function GetRowByVTypeId(ByVal vTypeId As Integer) As VoucherClass
+        Dim dt As DataTable = New DBMisc().GetDataTableSQL("SELECT * FROM VoucherClass WHERE VTypeID = @p0", vTypeId)
+        If dt.Rows.Count = 0 Then Return Nothing
+        Return New VoucherClass(Me, dt.Rows(0))
+    End Function
 
     Public Overrides Sub Delete()
         ' The whole delete runs as one transaction. An empty result from

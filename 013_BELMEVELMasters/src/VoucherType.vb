@@ -656,7 +656,7 @@ Imports Extension
 
     Private Sub DeleteVoucherClass(ByVal mRecID As Integer)
         Dim objVClasses As New VoucherClassView
-        Dim mrow As VoucherClasses = objVClasses.GetRowByVTypeId(Me.Id)
+        Dim mrow As VoucherClass = objVClasses.GetRowByVTypeId(Me.Id)
 
     End Sub
 
@@ -727,6 +727,30 @@ Imports Extension
             Abbreviation = value
         End Set
     End Property
+
+    ''' <summary>What the type is, as the voucher type list numbers it (TypeOfVoucher).</summary>
+    Public ReadOnly Property VoucherNature As VouchTypeMaster
+        Get
+            Return CType(TypeOfVoucher, VouchTypeMaster)
+        End Get
+    End Property
+
+    ''' <summary>The VAT class of the type's vouchers.</summary>
+    Public Property VATClass As eVATClass
+
+    ''' <summary>A retail (or credit) invoice: a type whose vouchers are no tax invoices.</summary>
+    Public ReadOnly Property IsRetailOrCreditInvoice As Boolean
+        Get
+            Return Not IsTaxInvoice
+        End Get
+    End Property
+
+    ''' <summary>The command the last save or delete of the type ran (AccessInfo keeps it).</summary>
+    Private ReadOnly Property PromptCommand As CommandOperation
+        Get
+            Return LastCommand
+        End Get
+    End Property
 #End Region
 
 End Class
@@ -747,6 +771,13 @@ End Class
     Public Sub New(ByVal sFilter As String)
         MyBase.New("VoucherType", "VoucherType_Id", sFilter)
     End Sub
+
+    ''' <summary>Column of a voucher type row that holds its class's key.</summary>
+    Public ReadOnly Property ClassID() As String
+        Get
+            Return "ClassID"
+        End Get
+    End Property
 
     Public Function CreateVoucherType() As IVoucherType Implements IVoucherTypeView.CreateVoucherType
         Dim mRow As IVoucherType = New Masters.VoucherTypes(Me)

@@ -426,7 +426,7 @@ Public Class frmVoucherType
             grdClass.CancelEdit()
         End If
         ' The point here is that we send a dataset with 4 tables to Save
-        Me.entityVoucherType = New VoucherType
+        Me.entityVoucherType = New VoucherTypes
         entityVoucherType.VoucherClassList = New VoucherClassList
         entityVoucherType.NumberingDetails = New NumberList
         entityVoucherType.DeclarationDetails = New DeclarationList
@@ -467,7 +467,7 @@ Public Class frmVoucherType
         entityVoucherType.CopiesCount = Val(txtNoOfCopies.Text.Trim())
         ' When the default entry is chosen, the printer field stores the template name instead of
         ' a printer name.
-        If cboDefaultPrinter.Text = ConST_Default Then
+        If cboDefaultPrinter.Text = DefaultPrinter Then
             entityVoucherType.Printer = txtPrintTemplateName.Text.Trim
         Else
             entityVoucherType.Printer = cboDefaultPrinter.Value
@@ -1090,8 +1090,67 @@ Public Class frmVoucherType
 
 
 #End Region
+
+#Region "Screen helpers"
+    ''' <summary>The master this screen edits, set by Load.</summary>
+    Private mMasterType As EnumMasters
+    ''' <summary>Prompt of the Save As name box.</summary>
+    Private Const ProvideValueForSaveAs As String = "Enter the name to save the voucher type as"
+    Private ReadOnly Property ApplicationName() As String
+        Get
+            Return Application.ProductName
+        End Get
+    End Property
+
+    ''' <summary>The country of the open company (0 with none open).</summary>
+    Private ReadOnly Property ApplicationCountry() As EnumCountry
+        Get
+            If BELMEVELInstance Is Nothing OrElse BELMEVELInstance.Features Is Nothing Then Return 0
+            Return CType(BELMEVELInstance.Features.Country, EnumCountry)
+        End Get
+    End Property
+
+    ''' <summary>Makes the screen the one of this master: its window ID follows.</summary>
+    Private Sub ConfigureMasterType(ByVal master As EnumMasters)
+        mMasterType = master
+        WindowID = GetWindowID()
+    End Sub
+
+    ''' <summary>Runs the controls' validation; a blank name is refused.</summary>
+    Private Function BELMEVELValidateForm() As Boolean
+        If Not Me.ValidateChildren() Then Return False
+        If txtName.Text.Trim.Length = 0 Then
+            NotifyUser("Name cannot be blank.", txtName, True)
+            Return False
+        End If
+        Return True
+    End Function
+
+    ''' <summary>The next free ID of the restart rows (column 5).</summary>
+    Private Function GetAutoSeqNo() As Integer
+        Dim maxId As Integer = 0
+        If grdRestart.ActiveTable IsNot Nothing Then
+            For Each r As DataRow In grdRestart.ActiveTable.Rows
+                If r.RowState <> DataRowState.Deleted AndAlso IsNumeric(r.Item(5)) AndAlso CInt(r.Item(5)) > maxId Then maxId = CInt(r.Item(5))
+            Next
+        End If
+        Return maxId + 1
+    End Function
+
+    ''' <summary>A master was created: the home page refreshes its lists.</summary>
+    Private Sub AddCreatedMaster(ByVal masterName As String)
+        WindowView.UpdateHomeModule(Me, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>The voucher template file read as a data set.</summary>
+    Private Function ConvertVendorToDataSet(ByVal path As String) As DataSet
+        Dim ds As New DataSet
+        ds.ReadXml(path)
+        Return ds
+    End Function
+#End Region
     Public Function GetWindowID() As String Implements IWindowID.GetWindowID
-        Return BELMEVELForms.frmVoucherType
+        Return WID.Masters.Accounts.VoucherTypes
     End Function
 
     Public Function GetMultiUserSecurityID() As MultiUserSecurity Implements IMultiUserSecurity.GetMultiUserSecurityID

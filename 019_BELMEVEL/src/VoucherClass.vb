@@ -159,4 +159,20 @@ Partial Public Class VoucherClass
         Return New VoucherClassLedger(v, v.CreateRow())
     End Function
 
+    ''' <summary>Column names of the voucher print template's Details table.</summary>
+    Public NotInheritable Class Col
+        Public Const CopiesCount As String = "CopiesCount"
+    End Class
+
+    ''' <summary>True for the natures whose vouchers carry input VAT (purchases and debit notes).</summary>
+    Public Shared Function IsVATInput(ByVal nature As VouchTypeMaster) As Boolean
+        Return nature = VouchTypeMaster.Purchase OrElse nature = VouchTypeMaster.Debit_Note
+    End Function
+
+    ''' <summary>True for the natures whose vouchers carry output VAT (sales and credit notes).</summary>
+    Public Shared Function IsVATOutput(ByVal nature As VouchTypeMaster) As Boolean
+        Return nature = VouchTypeMaster.Sales OrElse nature = VouchTypeMaster.Credit_Note
+    End Function
+
 End Class
+

@@ -1,0 +1,50 @@
+''' <summary>
+''' Lists and saves of masters for the master screens that work on data sets (frmVoucherType).
+''' </summary>
+Public NotInheritable Class clsMasters
+
+    ''' <summary>The table each master is kept in.</summary>
+    Private Shared Function TableOf(ByVal master As EnumMasters) As String
+        Select Case master
+            Case EnumMasters.VoucherType : Return "VoucherType"
+        End Select
+        Throw New ArgumentOutOfRangeException("master")
+    End Function
+
+    ''' <summary>The records of a master, as the first table of a data set (bAll: every column).</summary>
+    Public Shared Function GetList(ByVal master As EnumMasters, ByVal bAll As Boolean) As DataSet
+        Dim ds As New DataSet
+        ds.Tables.Add(New DBMisc().GetDataTableSQL("SELECT * FROM [" & TableOf(master) & "]"))
+        Return ds
+    End Function
+
+    ''' <summary>True when a row of dt holds value in column (case ignored); False when dt lacks the column.</summary>
+    Public Shared Function IsDuplicateString(ByVal dt As DataTable, ByVal value As String, ByVal column As String) As Boolean
+        If dt Is Nothing OrElse Not dt.Columns.Contains(column) Then Return False
+        For Each row As DataRow In dt.Rows
+            If row.RowState <> DataRowState.Deleted AndAlso String.Equals(Convert.ToString(row(column)).Trim, value, StringComparison.OrdinalIgnoreCase) Then Return True
+        Next
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Saves a voucher type: a new row when id is not a stored key (the entity's ItemId then takes
+    ''' the new key), else the row of that key is altered. True when the row was written.
+    ''' </summary>
+    Public Shared Function SaveVoucherType(ByVal entity As IVoucherType, ByVal id As Integer, ByVal ds As DataSet) As Boolean
+        Dim db As New DBMisc
+        Dim name As String = CType(entity, IBaseEntity).Name
+        If id > 0 Then
+            Return db.ExecSQLQuery("UPDATE VoucherType SET Name = @p0 WHERE VoucherType_Id = @p1", name, id) > 0
+        End If
+        Dim newId As Object = db.ExecuteQueryReturnField("INSERT INTO VoucherType (Name) VALUES (@p0); SELECT SCOPE_IDENTITY()", name)
+        If newId Is Nothing OrElse IsDBNull(newId) Then Return False
+        entity.ItemId = CInt(newId)
+        Return True
+    End Function
+
+    ''' <summary>The folder of the program's data for all users (voucher print templates live under it).</summary>
+    Public Shared Function GetCurrentUserProgramData() As String
+        Return Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData)
+    End Function
+End Class
