@@ -35,8 +35,81 @@ Public Class MasterFactory
         MessageWindow.ShowDialog(174)
     End Sub
 
-    Public Function IsFormAlreadyOpened(ByVal sWID As String, ByVal ModeCA As eSaveModeType) As Boolean
+    ''' <summary>
+    ''' The screen each master window ID opens (Nothing for an ID no master screen has here).
+    ''' </summary>
+    Public Shared Function GetFormType(ByVal sWID As String) As Type
+        Select Case sWID
+            Case WID.Masters.Accounts.Ledger : Return GetType(frmTestLedger)
+            Case WID.Masters.Accounts.CreditLimit : Return GetType(frmCreditLimit)
+            Case WID.Masters.Accounts.Scenarios : Return GetType(frmScenario)
+            Case WID.Masters.Accounts.VoucherTypes : Return GetType(frmVoucherType)
+            Case WID.Masters.Accounts.Currencies : Return GetType(frmCurrency)
+            Case WID.Masters.Accounts.CostCentreClass : Return GetType(frmCostCentreClass)
+            Case WID.Masters.Accounts.RateOfExchange : Return GetType(frmRateOfExchange)
+            Case WID.Masters.Accounts.Project : Return GetType(frmProjects)
+            Case WID.Masters.Accounts.ProjectStatus : Return GetType(frmProjectStatus)
+            Case WID.Masters.Accounts.CustomerLedger : Return GetType(frmCustomerLedger)
+            Case WID.Masters.Inventory.StockItems, WID.Masters.MultiMode.Inventory.StockItem : Return GetType(frmStkItem)
+            Case WID.Masters.Inventory.PriceList : Return GetType(frmPriceList)
+            Case WID.Masters.Inventory.ReorderLevels : Return GetType(frmReorderLevel)
+            Case WID.Masters.Inventory.PriceLevel : Return GetType(frmPriceLevels)
+            Case WID.Masters.Inventory.ItemAttributes : Return GetType(frmStockItemAttributes)
+            Case WID.Masters.Inventory.DiscountScheme : Return GetType(frmDiscountScheme)
+            Case WID.Masters.Inventory.Brand : Return GetType(frmBrand)
+            Case WID.Masters.Inventory.Manufacturer : Return GetType(frmManufacturer)
+            Case WID.Masters.Inventory.ExciseTypeOfDuty : Return GetType(frmExciseTypeOfDuty)
+            Case WID.Masters.Inventory.MRPList : Return GetType(frmMRPList)
+            Case WID.Masters.POS.Tender : Return GetType(frmTender)
+            Case WID.Masters.LCManagement.LCMaster : Return GetType(frmLCMaster)
+            Case WID.Masters.Statutory.DeducteeTypes : Return GetType(frmDeducteeType)
+            Case WID.Masters.Statutory.TCSNatureOfGoods : Return GetType(frmNatureOfGoods)
+            Case WID.Masters.Statutory.TDSNatureOfPymts : Return GetType(frmNatureOfPayments)
+            Case WID.Masters.Statutory.ServiceCategory : Return GetType(frmServiceCategory)
+            Case WID.Masters.Statutory.FBTAssesseeType : Return GetType(frmFBTAssessee)
+            Case WID.Masters.Statutory.FBTCategory : Return GetType(frmFBTCategory)
+            Case WID.Masters.ManufacturingProcess.MachineDefinition : Return GetType(frmMachineDefinition)
+            Case WID.Masters.ManufacturingProcess.WorkCenter : Return GetType(frmWorkCenter)
+            Case WID.Masters.ManufacturingProcess.Sequence : Return GetType(frmSequence)
+        End Select
+        Return Nothing
+    End Function
 
+    ''' <summary>
+    ''' True when the screen of this window ID is open already; it is then brought to the front.
+    ''' </summary>
+    Public Function IsFormAlreadyOpened(ByVal sWID As String, ByVal ModeCA As eSaveModeType) As Boolean
+        Dim t As Type = GetFormType(sWID)
+        If t Is Nothing Then Return False
+        For Each open As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms
+            If open.GetType() Is t Then
+                open.Activate()
+                Return True
+            End If
+        Next
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' A new screen for the window ID, set to the mode, window ID and record (ID 0: none) asked
+    ''' for; Nothing for an ID no master screen has.
+    ''' </summary>
+    Private Function CreateForm(ByVal sWID As String, ByVal ModeCA As eSaveModeType, ByVal ID As Integer) As System.Windows.Forms.Form
+        Dim t As Type = GetFormType(sWID)
+        If t Is Nothing Then Return Nothing
+        Dim f As System.Windows.Forms.Form
+        If t Is GetType(frmCurrency) Then
+            f = New frmCurrency(sWID)
+        Else
+            f = CType(Activator.CreateInstance(t, True), System.Windows.Forms.Form)
+        End If
+        Dim master As MasterBaseNew = TryCast(f, MasterBaseNew)
+        If master IsNot Nothing Then
+            master.ModeCA = ModeCA
+            master.WindowID = sWID
+            If ID <> 0 Then master.ID = ID
+        End If
+        Return f
     End Function
 
     Public Sub Show(ByVal sWID As String, Optional ByVal ModeCA As eSaveModeType = 2, Optional ByVal ID As Integer = 0)
@@ -50,6 +123,9 @@ Public Class MasterFactory
 
         WindowView.ShowHomeModule(sWID)
         Dim f As IHome = WindowView.GetHomeModule()
+        Dim frm As System.Windows.Forms.Form = CreateForm(sWID, ModeCA, ID)
+        If frm Is Nothing Then Exit Sub
+        FormSettings(frm, TryCast(f, System.Windows.Forms.Form))
 
     End Sub
 
@@ -70,6 +146,10 @@ Public Class MasterFactory
         End If
 
         Dim f As IHome = WindowView.GetHomeModule()
+        Dim frm As System.Windows.Forms.Form = CreateForm(sWID, ModeCA, ID)
+        If frm Is Nothing Then Exit Sub
+        AddHandler frm.Closed, AddressOf WindowView.UpdateHomeModule
+        frm.ShowDialog(TryCast(f, System.Windows.Forms.IWin32Window))
 
     End Sub
 
