@@ -1110,10 +1110,23 @@ Public Class frmVoucherType
         End Get
     End Property
 
-    ''' <summary>Makes the screen the one of this master: its window ID follows.</summary>
+    ''' <summary>
+    ''' Makes the screen the one of this master: its window ID follows, and the data set Save fills
+    ''' gets its tables (classes by EClassCOL, numbering rows by ERestartCOL, declarations).
+    ''' </summary>
     Private Sub ConfigureMasterType(ByVal master As EnumMasters)
         mMasterType = master
         WindowID = GetWindowID()
+        Dim tables As String()() = {New String() {VoucherClassList.DBTableName, "Extra", "ID", "Extra2", "Name"}, _
+                                    New String() {NumberList.DBTableName, "Extra", "Extra2", "Date", "No", "Particular"}, _
+                                    New String() {DeclarationList.DBTableName, "beginDate", "declaration"}}
+        For Each columns As String() In tables
+            If dsMaster.Tables.Contains(columns(0)) Then Continue For
+            Dim dt As DataTable = dsMaster.Tables.Add(columns(0))
+            For i As Integer = 1 To columns.Length - 1
+                dt.Columns.Add(columns(i), GetType(Object))
+            Next
+        Next
     End Sub
 
     ''' <summary>Runs the controls' validation; a blank name is refused.</summary>
