@@ -1,7 +1,7 @@
 Namespace Global.BELMEVEL
 
-''' <summary>Text helpers named after the VB string functions they extend.</summary>
-Public Module [String]
+''' <summary>Text helpers named after the VB string functions they extend (Friend: its AscW would hide VB's AscW in the BELMEVEL namespaces of other parts).</summary>
+Friend Module [String]
     ''' <summary>The Unicode code of each character of the text, separated by spaces ("" for none).</summary>
     Public Function AscW(ByVal value As Object) As String
         Dim text As String = Convert.ToString(value)
