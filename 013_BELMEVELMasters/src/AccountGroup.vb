@@ -808,9 +808,9 @@ End Interface
             Dim row As DataRow = Nothing
 
             ' Each call replaces the alias view and adds a new row to m_dsChildData.
-            m_childView = New AliasAccountGroupView(The30CCollection, The30CCollection.m_dtChild, Me.m_dsChildData)
-            row = m_dsChildData.Tables(CInt(AliasAccountGroupView.TableAliasAccountGroup)).Rows.Add
-            CType(Me.Alias, AliasAccountGroupView).m_row = row
+            m_childView = New AliasAccountGroupView(Me)
+            row = m_childView.CreateRow()
+            m_childView.AddRow(row)
 
 
         Catch ex As Exception

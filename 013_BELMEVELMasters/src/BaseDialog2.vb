@@ -98,4 +98,12 @@ Public Class BaseDialog2
     Protected Overridable Sub AfterMasterClose(ByVal e As MasterSaveEventArgs)
     End Sub
 
+    ''' <summary>True while the dialog holds changes not saved yet.</summary>
+    Protected Property IsDirty As Boolean
+
+    ''' <summary>Marks the dialog's values as saved (no changes pending).</summary>
+    Protected Sub ClearDirty()
+        IsDirty = False
+    End Sub
+
 End Class

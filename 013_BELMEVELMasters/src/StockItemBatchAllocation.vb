@@ -86,6 +86,15 @@ Public Class StockItemBatchAllocation
         End Set
     End Property
 
+    Public Property HAS_ADDITIONAL_UNIT() As Boolean Implements IStockItemBatchAllocation.HAS_ADDITIONAL_UNIT
+        Get
+            Return CBool(GetColumnValue("HAS_ADDITIONAL_UNIT", False))
+        End Get
+        Set(ByVal Value As Boolean)
+            SetColumnValue("HAS_ADDITIONAL_UNIT", Value)
+        End Set
+    End Property
+
     Public Property OpeningRate() As Decimal Implements IStockItemBatchAllocation.OpeningRate
         Get
             Return CDec(GetColumnValue("OpeningRate", 0D))

@@ -75,6 +75,7 @@ Partial Friend Class frmDefaultLedgers
     ''' be carried into those literals.
     ''' </summary>
     Private Enum ECOL
+        ID = 3
         LedgerName = 4
         VatClass = 5
         Percentage = 6
@@ -155,9 +156,9 @@ Partial Friend Class frmDefaultLedgers
 
             ' The ID column is kept for the row key but not shown: its width is 0 and it is
             ' hidden.
-            .SetColHeaderText(Col.ID, "ID")
-            .SetColWidth(Col.ID, 0)
-            .SetColVisible(Col.ID, False)
+            .SetColHeaderText(ECOL.ID, "ID")
+            .SetColWidth(ECOL.ID, 0)
+            .SetColVisible(ECOL.ID, False)
 
             .SetColHeaderText(ECOL.LEDGERNAME, "Ledger Name")
             .SetColWidth(ECOL.LEDGERNAME, 130)

@@ -2,7 +2,7 @@ Imports System.ComponentModel
 Imports BELMEVEL.BizLogic
 ''' <summary>
 ''' Entry form for an excise duty type: a name, a description and two display flags, saved through
-''' BizLogic.ExciseTypeOfDuty.
+''' ExciseTypeOfDuty.
 ''' </summary>
 Public Class frmExciseTypeOfDuty
     Inherits MasterBaseNew
@@ -37,7 +37,7 @@ Public Class frmExciseTypeOfDuty
     Private Sub frmExciseTypeOfDuty_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Cursor = Cursors.WaitCursor
         Try
-            etod = New BizLogic.ExciseTypeOfDuty
+            etod = New ExciseTypeOfDuty
             Cursor = Cursors.Default
         Catch
             Cursor = Cursors.Default
@@ -103,7 +103,7 @@ Public Class frmExciseTypeOfDuty
                 Throw New ApplicationException(ErrorHandler.CleanString(UI_REQUIREDTYPE))
             End If
             If etod Is Nothing Then
-                etod = New BizLogic.ExciseTypeOfDuty
+                etod = New ExciseTypeOfDuty
             End If
             With etod
                 .Name = txtExciseTypeOfDuty.Text
@@ -137,7 +137,7 @@ Public Class frmExciseTypeOfDuty
         Cursor = Cursors.WaitCursor
         Try
             If etod Is Nothing Then
-                etod = New BizLogic.ExciseTypeOfDuty
+                etod = New ExciseTypeOfDuty
             End If
             With etod
                 .Name = txtExciseTypeOfDuty.Text
@@ -183,7 +183,7 @@ Public Class frmExciseTypeOfDuty
         If answer = MsgBoxResult.Yes Then
             Try
                 If etod Is Nothing Then
-                    etod = New BizLogic.ExciseTypeOfDuty
+                    etod = New ExciseTypeOfDuty
                 End If
                 With etod
                     ' A failed CInt conversion is raised inside the Try, so it also ends in

@@ -38,9 +38,15 @@ Partial Public Class frmOpeningBalanceOfExtraUnits
     ''' <remarks></remarks>
     Public Sub SetData()
         ' Needs OwnerBA to be non-Nothing.
-        OwnerBA.GetUnitFromBA()
+        GetUnitFromBA(OwnerBA)
 
 
+    End Sub
+
+    ''' <summary>Shows the allocation's opening quantities in the second and third units.</summary>
+    Private Sub GetUnitFromBA(ByVal BA As IStockItemBatchAllocation)
+        Me.txtUnit2.Text = BA.OpeningBalance_Unit2.ToString()
+        Me.txtUnit3.Text = BA.OpeningBalance_Unit3.ToString()
     End Sub
 
     Private Sub txtUnit2_ProcessTabKey(ByVal forward As Boolean) Handles txtUnit2.ProcessTabKey

@@ -21,6 +21,8 @@ Public Interface IExciseTypeOfDuty
     ''' Saves under a new name; the name is the only input.
     ''' </summary>
     Sub SaveAs(ByVal newName As String)
+    ''' <summary>Saves; with isSaveAs, as a copy (a new record).</summary>
+    Overloads Sub Save(ByVal isSaveAs As Boolean)
     ''' <summary>The record's key.</summary>
     ReadOnly Property Code() As Integer
     Property AliasName() As String

@@ -20,6 +20,8 @@ Public Interface IStockItemBatchAllocation
     ''' </summary>
     Property OpeningBalance_Unit2() As Decimal
     Property OpeningBalance_Unit3() As Decimal
+    ''' <summary>True when the item has an additional unit (set by the extra-units screen).</summary>
+    Property HAS_ADDITIONAL_UNIT() As Boolean
 #End Region
 
 #Region "Views"
