@@ -59,6 +59,23 @@ End Sub
 Protected Sub FireAfterDelete(ByVal sender As Object)
 
 End Sub
+
+''' <summary>Raised when a master was saved, renamed or deleted, with the level it tells (e.g. "ClassLevel").</summary>
+Public Shared Event TPAlterNotification(ByVal sender As Object, ByVal level As String)
+
+''' <summary>Tells the listeners of TPAlterNotification that this record was altered.</summary>
+Protected Sub FireTPAlterNotification(ByVal level As String)
+    RaiseEvent TPAlterNotification(Me, level)
+End Sub
+
+''' <summary>True when another record of the view (not this one) has this name (column Name).</summary>
+Protected Function NameExists(ByVal name As String) As Boolean
+    If m_view Is Nothing OrElse Not m_view.DataTable.Columns.Contains("Name") Then Return False
+    For Each row As DataRow In m_view.DataTable.Rows
+        If row IsNot m_row AndAlso row.RowState <> DataRowState.Deleted AndAlso String.Equals(row("Name").ToString(), name, StringComparison.OrdinalIgnoreCase) Then Return True
+    Next
+    Return False
+End Function
 #End Region
 
 #Region "Properties"

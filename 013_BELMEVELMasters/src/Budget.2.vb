@@ -498,6 +498,9 @@ End Class
 
 #Region "Properties"
 
+    ''' <summary>The class's entry in the remote masters list (renames are recorded there for data sync).</summary>
+    <NonSerialized()> Private ReadOnly DcCostCentreClass As New RemoteMaster(REMOTE_TABLE_MASTERS, UTL_TYPE_COSTCENTRE_CLASS)
+
     Public ReadOnly Property View() As ICostCentreClassView Implements ICostCentreClass.View
         Get
             Return Me.GetView()

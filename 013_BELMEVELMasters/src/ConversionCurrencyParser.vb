@@ -289,4 +289,55 @@ Public Class ConversionCurrencyParser
 
         Return dt
     End Function
+
+    ''' <summary>
+    ''' Puts the currency names typed as signs into the currency list's own names: a name or name
+    ''' variation of a currency in tblCurrency (e.g. "$" for "USD") becomes that currency's name.
+    ''' </summary>
+    Private Sub GetCurrencyExchangeSign()
+        mBaseCurrencyName = CurrencyNameOf(mBaseCurrencyName)
+        mForExCurrencyName = CurrencyNameOf(mForExCurrencyName)
+    End Sub
+
+    ''' <summary>The name of the currency whose name or name variation sign is (sign itself when none).</summary>
+    Private Function CurrencyNameOf(ByVal sign As String) As String
+        If String.IsNullOrEmpty(sign) Then Return sign
+        If dtCurrency Is Nothing Then dtCurrency = GetAllCurrency()
+        For Each row As DataRow In dtCurrency.Rows
+            If sign = row("Currency_Name").ToString OrElse sign = row("Currency_NameVariation").ToString Then Return row("Currency_Name").ToString
+        Next
+        Return sign
+    End Function
+
+    ''' <summary>
+    ''' A sign typed before a currency name ("-USD 100") belongs to the amount: it is taken off the
+    ''' name and put on the amount ("-" negates it, "+" leaves it).
+    ''' </summary>
+    Private Sub decideSigns(ByRef baseAmount As String, ByRef baseSign As String, ByRef foreignAmount As String, ByRef foreignSign As String)
+        MoveSign(baseAmount, baseSign)
+        MoveSign(foreignAmount, foreignSign)
+    End Sub
+
+    Private Sub MoveSign(ByRef amount As String, ByRef sign As String)
+        If String.IsNullOrEmpty(sign) OrElse (sign(0) <> "-"c AndAlso sign(0) <> "+"c) Then Return
+        If sign(0) = "-"c Then amount = If(amount.StartsWith("-"), amount.Substring(1), "-" & amount)
+        sign = sign.Substring(1)
+    End Sub
+
+    ''' <summary>
+    ''' Today's standard rate of the foreign currency: the one of CurrencyID when given, else the one
+    ''' named by the foreign sign (0 when it has none).
+    ''' </summary>
+    Private Function GetCurrencyExchangeRate() As Decimal
+        Dim id As Integer = CInt(Val(CurrencyID))
+        If id = 0 Then
+            For Each row As DataRow In objclsUser.GetCurrentExchangeRate(Date.Today).Rows
+                If mForExCurrencyName = row("Currency_Name").ToString OrElse mForExCurrencyName = row("Currency_NameVariation").ToString Then
+                    id = CInt(row("Currency_ID"))
+                    Exit For
+                End If
+            Next
+        End If
+        Return objclsUser.GetCurrencyExchangeRate(id, Date.Today)
+    End Function
 End Class

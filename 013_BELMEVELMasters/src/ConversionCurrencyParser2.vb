@@ -19,6 +19,7 @@ Public Class ConversionCurrencyParser2
     Private BaseConvAmount As Decimal
     Private ForExConvAmount As Decimal
     Private ForExIsSuffix As Boolean
+    Private dtCurrency As DataTable
     Private BaseCurrencyIsSuffix As Boolean
 #End Region
 
@@ -180,6 +181,25 @@ Public Class ConversionCurrencyParser2
     End Function
 #End Region
 
+
+    ''' <summary>
+    ''' Puts the currency names typed as signs into the currency list's own names: a name or name
+    ''' variation of a currency in tblCurrency (e.g. "$" for "USD") becomes that currency's name.
+    ''' </summary>
+    Private Sub GetCurrencyExchangeSign()
+        mBaseCurrencyName = CurrencyNameOf(mBaseCurrencyName)
+        mForExCurrencyName = CurrencyNameOf(mForExCurrencyName)
+    End Sub
+
+    ''' <summary>The name of the currency whose name or name variation sign is (sign itself when none).</summary>
+    Private Function CurrencyNameOf(ByVal sign As String) As String
+        If String.IsNullOrEmpty(sign) Then Return sign
+        If dtCurrency Is Nothing Then dtCurrency = GetDataTable("SELECT * FROM tblCurrency ORDER BY SortOrder ASC")
+        For Each row As DataRow In dtCurrency.Rows
+            If sign = row("Currency_Name").ToString OrElse sign = row("Currency_NameVariation").ToString Then Return row("Currency_Name").ToString
+        Next
+        Return sign
+    End Function
 
 #Region "IDisposable Support"
     Private disposedValue As Boolean       ' To detect redundant calls

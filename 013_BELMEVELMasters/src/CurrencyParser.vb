@@ -238,7 +238,7 @@ Public Class CurrencyParser
             Dim oReadCurrency As New CurrencyLayerDesc.ReadCurrency
             ' ForExCurrency must be assigned before this point, or this throws
             ' NullReferenceException. Its CurrencyID and the date select the standard rate.
-            Dim result As Boolean = oReadCurrency.GETCURRENCY(Me.ForExCurrency.CurrencyID, Tempdate)
+            Dim result As Boolean = oReadCurrency.GETCURRENCY(Me.ForExCurrency.PrimaryKey, Tempdate)
 
 
             If result Then
@@ -579,6 +579,40 @@ Public Class CurrencyParser
         dt = GetDataTable("SELECT * FROM tblCurrency ORDER BY SortOrder ASC")
         Return dt
     End Function
+
+    ''' <summary>
+    ''' Puts the currency names typed as signs into the currency list's own names: a name or name
+    ''' variation of a currency in tblCurrency (e.g. "$" for "USD") becomes that currency's name.
+    ''' </summary>
+    Private Sub GetCurrencyExchangeSign()
+        mBaseCurrencyName = CurrencyNameOf(mBaseCurrencyName)
+        mForExCurrencyName = CurrencyNameOf(mForExCurrencyName)
+    End Sub
+
+    ''' <summary>The name of the currency whose name or name variation sign is (sign itself when none).</summary>
+    Private Function CurrencyNameOf(ByVal sign As String) As String
+        If String.IsNullOrEmpty(sign) Then Return sign
+        If dtCurrency Is Nothing Then dtCurrency = GetAllCurrency()
+        For Each row As DataRow In dtCurrency.Rows
+            If sign = row("Currency_Name").ToString OrElse sign = row("Currency_NameVariation").ToString Then Return row("Currency_Name").ToString
+        Next
+        Return sign
+    End Function
+
+    ''' <summary>
+    ''' A sign typed before a currency name ("-USD 100") belongs to the amount: it is taken off the
+    ''' name and put on the amount ("-" negates it, "+" leaves it).
+    ''' </summary>
+    Private Sub decideSigns(ByRef baseAmount As String, ByRef baseSign As String, ByRef foreignAmount As String, ByRef foreignSign As String)
+        MoveSign(baseAmount, baseSign)
+        MoveSign(foreignAmount, foreignSign)
+    End Sub
+
+    Private Sub MoveSign(ByRef amount As String, ByRef sign As String)
+        If String.IsNullOrEmpty(sign) OrElse (sign(0) <> "-"c AndAlso sign(0) <> "+"c) Then Return
+        If sign(0) = "-"c Then amount = If(amount.StartsWith("-"), amount.Substring(1), "-" & amount)
+        sign = sign.Substring(1)
+    End Sub
     'This function will become obsolete now rather than connecting to database it will use currency.incubation class
     'and forex conversions.incubation class
     Private Function GetCurrencyExchangeRateOLD(ByVal dtExchageDate As DateTime, ByVal type As eTypeOfCurrencyRate) As DataTable

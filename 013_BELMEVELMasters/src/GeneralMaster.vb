@@ -53,6 +53,12 @@ Public Module GeneralMaster
         End Get
     End Property
 
+    ''' <summary>Company lookups and questions of the older screens.</summary>
+    Public ReadOnly objCOM As New clsCOM
+
+    ''' <summary>The signed-in user's session (office, exchange rates).</summary>
+    Public ReadOnly objclsUser As New clsUser
+
     ''' <summary>Rows of a query on the company database.</summary>
     Public Function GetDataTable(ByVal sql As String) As DataTable
         Return New DBMisc().GetDataTableSQL(sql)
