@@ -388,6 +388,15 @@ Public MustInherit Class BaseView
         Return GetViewQuery() & " WHERE " & m_filter
     End Function 'GetFileteredViewQuery
 
+    ''' <summary>
+    ''' The WHERE clause that keeps, of the rows of table a view query reads, those the view's filter
+    ''' selects ("" when the view has no filter).
+    ''' </summary>
+    Protected Function GetWhereClauseForChildsInViewsForEntity(ByVal table As String) As String
+        If String.IsNullOrEmpty(m_filter) Then Return ""
+        Return " WHERE " & m_filter
+    End Function
+
     Protected Overridable Function GetViewQuery() As String
 
         Return "SELECT * FROM [" & TableName & "]"

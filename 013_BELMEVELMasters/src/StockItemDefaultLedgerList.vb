@@ -105,6 +105,31 @@ Public Class StockItemDefaultLedgerList
         End Set
     End Property
     '************* Private Properties ******************
+    ''' <summary>The stock item the list belongs to (its view's owner).</summary>
+    Private ReadOnly Property StockItem() As IStockItem
+        Get
+            Return TryCast(mView.Owner, IStockItem)
+        End Get
+    End Property
+
+    ''' <summary>The rows the last LoadData read.</summary>
+    Private ReadOnly Property Table() As DataTable
+        Get
+            Return m_table
+        End Get
+    End Property
+    <NonSerialized()> Private m_table As DataTable
+
+    ''' <summary>Reads the default ledger rows of one list of the item (2 sales, 3 purchase) into Table.</summary>
+    Private Sub LoadData(ByVal listType As Integer, ByVal stockItemID As Integer)
+        m_table = New DBMisc().GetDataTableSQL("SELECT * FROM StockItemDefaultLedgerList WHERE StockItemID = @p0 AND ListType = @p1", stockItemID, listType)
+    End Sub
+
+    ''' <summary>Makes the record stand for a new row of its view.</summary>
+    Private Sub AddNew()
+        m_row = mView.CreateRow()
+        mView.AddRow(m_row)
+    End Sub
     Private Property LedgerID() As Integer
         Get
             Return Me._LedgerID
@@ -180,7 +205,7 @@ Public Class StockItemDefaultLedgerList
             ' With no view nothing is loaded, and the result stays False.
             If Not Me.View Is Nothing Then
                 LedgerList = Me.View.CloneInstance(False)
-                LedgerList.LoadData(2, Me.StockItem.ID)
+                LedgerList.LoadData(2, Me.StockItem.PrimaryKey)
                 Dim Row As DataRow
                 Dim Ledlist As StockItemDefaultLedgerList
                 Ledlist = New StockItemDefaultLedgerList(LedgerList.View)
@@ -218,7 +243,7 @@ Public Class StockItemDefaultLedgerList
         Try
             If Not Me.View Is Nothing Then
                 LedgerList = Me.View.CloneInstance(False)
-                LedgerList.LoadData(3, Me.StockItem.ID)
+                LedgerList.LoadData(3, Me.StockItem.PrimaryKey)
                 Dim Row As DataRow
                 Dim Ledlist As StockItemDefaultLedgerList
                 Ledlist = New StockItemDefaultLedgerList(LedgerList.View)
@@ -252,9 +277,9 @@ Public Class StockItemDefaultLedgerList
             If Not Me.View Is Nothing Then
                 ledgerlist = Me.View.CloneInstance(False)
                 If bSales = True Then
-                    ledgerlist.LoadData(2, Me.StockItem.ID)
+                    ledgerlist.LoadData(2, Me.StockItem.PrimaryKey)
                 Else
-                    ledgerlist.LoadData(3, Me.StockItem.ID)
+                    ledgerlist.LoadData(3, Me.StockItem.PrimaryKey)
                 End If
                 Dim Row As DataRow
                 Dim Ledlist As StockItemDefaultLedgerList
@@ -349,6 +374,10 @@ Public Class StockItemDefaultLedgerListView
     End Property
 #End Region 'Overriden Methods
 #Region "IStockItemDefaultLedgerListView Member Methods"
+    ''' <summary>A new list record on a new view of the same stock item (its rows loaded when bLoadAllData).</summary>
+    Public Function CloneInstance(ByVal bLoadAllData As Boolean) As IStockItemDefaultLedgerList Implements IStockItemDefaultLedgerListView.CloneInstance
+        Return New StockItemDefaultLedgerList(New StockItemDefaultLedgerListView(CType(Owner, StockItem), bLoadAllData))
+    End Function
     '******************************************************************************
     'Name : GetEntityFromDataRow
     'Desc : Creates the entity for a data row
