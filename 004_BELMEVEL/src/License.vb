@@ -52,6 +52,13 @@ Public Class License
 
 #Region " Methods "
 
+    ''' <summary>The base currency of the company in use (its currency symbol).</summary>
+    Public Shared ReadOnly Property BaseCurrency() As String
+        Get
+            Return gCompany.CurrencySymbol
+        End Get
+    End Property
+
     Friend Overloads Shared Function IsLocalIPAddress(ByVal ipaddress As String) As Boolean
 
     End Function

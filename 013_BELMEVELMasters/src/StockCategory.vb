@@ -433,6 +433,11 @@ Public Class StockCategoryView
     ''' called in the constructor.
     ''' </summary>
     ''' <remarks></remarks>
+    ''' <summary>The view query already holds the filter (GetWhereClauseForChildsInViewsForEntity).</summary>
+    Protected Overrides Function GetFileteredViewQuery() As String
+        Return GetViewQuery()
+    End Function
+
     Protected Overrides Function GetViewQuery() As String
         Dim query As New StringBuilder
 

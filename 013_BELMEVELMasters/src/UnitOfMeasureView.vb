@@ -22,6 +22,10 @@ Imports belmevel.BELMEVELDebug
 	End Sub
 #End Region 'Constructors
 #Region "Public Methods & Properties"
+	''' <summary>The units (ID, Sym), by symbol, for unit lists.</summary>
+	Public Function getUnitOfMeasureList() As DataTable Implements IUnitOfMeasureView.getUnitOfMeasureList
+		Return GetDataTable("SELECT iUnitOfMeasureID AS ID, sSymbol AS Sym FROM " & TableNames.cTableName_UnitOfMeasure & " ORDER BY sSymbol")
+	End Function
 	Public Function CreateUnitOfMeasure() As IUnitOfMeasure Implements IUnitOfMeasureView.CreateUnitOfMeasure
 		Return New UnitOfMeasure(Me)
 	End Function

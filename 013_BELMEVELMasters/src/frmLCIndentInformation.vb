@@ -60,6 +60,17 @@ Public Class frmLCIndentInformation
         ' The list shows the currency code, and the selected value is iCurrencyId.
         cmbCurrency.FillData(GetDataTable("SELECT distinct iCurrencyId,sCurrencyCode,sCurrencyName FROM tblCurrency"), "iCurrencyId", "sCurrencyCode", False, True, eFillType.FillByID)
     End Sub
+    ''' <summary>Selects the currency of the LC's transaction (its CurrencyName) when an LC is given.</summary>
+    Private Sub setLastTransaction()
+        Dim currencies As DataTable = TryCast(cmbCurrency.Properties.DataSource, DataTable)
+        If LC Is Nothing OrElse currencies Is Nothing Then Return
+        For Each row As DataRow In currencies.Rows
+            If row("sCurrencyCode").ToString() = LC.CurrencyName Then
+                cmbCurrency.EditValue = row("iCurrencyId")
+                Exit For
+            End If
+        Next
+    End Sub
     Private Sub GridLoad()
         Dim sSQL As String
         Dim rowIndex As Integer
@@ -68,7 +79,7 @@ Public Class frmLCIndentInformation
 
 
         'Fill Grid UOM
-        uomView = New clsUnitOfMeasureView
+        uomView = New UnitOfMeasureView
         dtUOM = uomView.getUnitOfMeasureList()
 
         With grd

@@ -41,7 +41,7 @@ Public Class frmLCTransactionDetails
             With dt.Rows(0)
                 ' Base-currency LCs show the base amount, while other currencies show the amount
                 ' in the transaction currency.
-                If LC.CurrencyName = Global.License.BaseCurrency Then
+                If LC.CurrencyName = License.BaseCurrency Then
                     txtLCAmount.EditValue = .Item("po_transaction_amount")
                 Else
                     txtLCAmount.EditValue = .Item("po_transaction_currency_amount")

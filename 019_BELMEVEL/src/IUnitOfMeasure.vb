@@ -33,4 +33,6 @@ End Interface
 Public Interface IUnitOfMeasureView
     Inherits IBaseMasterView
     Function CreateUnitOfMeasure() As IUnitOfMeasure
+    ''' <summary>The units (ID, Sym), for unit lists.</summary>
+    Function getUnitOfMeasureList() As DataTable
 End Interface
