@@ -60,6 +60,11 @@ Public MustInherit Class BaseChildEntity : Inherits BaseEntity : Implements IBas
            Return ""
        End Function
 
+       ''' <summary>The XML of a record: its row.</summary>
+       Protected Function GetXML(ByVal entity As BaseEntity) As String
+           Return RowXML(entity)
+       End Function
+
        Public Overridable Function GetXElement() As System.Xml.Linq.XElement Implements IXML.GetXElement
            Return Nothing
        End Function

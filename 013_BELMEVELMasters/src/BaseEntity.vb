@@ -409,6 +409,16 @@ Public Function GetLastError() As String
 Return ""
 End Function
 
+    ''' <summary>The XML of a record's row (the DataSet form of a one-row copy of its table); "" without a row.</summary>
+    Protected Shared Function RowXML(ByVal entity As BaseEntity) As String
+        If entity Is Nothing OrElse entity.m_row Is Nothing Then Return ""
+        Dim table As DataTable = entity.m_row.Table.Clone()
+        table.ImportRow(entity.m_row)
+        Dim ds As New DataSet(If(String.IsNullOrEmpty(table.TableName), "Record", table.TableName))
+        ds.Tables.Add(table)
+        Return ds.GetXml()
+    End Function
+
     Protected Overridable Sub SetDefault()
 
     End Sub

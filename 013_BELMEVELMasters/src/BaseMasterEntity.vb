@@ -63,6 +63,22 @@ End Sub
 ''' <summary>Raised when a master was saved, renamed or deleted, with the level it tells (e.g. "ClassLevel").</summary>
 Public Shared Event TPAlterNotification(ByVal sender As Object, ByVal level As String)
 
+''' <summary>A copy of the record on a new row of its view (its values, no key); it becomes LastEntity.</summary>
+Protected Function Clone() As Object
+    Dim copy As BaseMasterEntity = CType(MemberwiseClone(), BaseMasterEntity)
+    copy.CreateOldPrimaryKey()
+    LastEntity = copy
+    Return copy
+End Function
+
+''' <summary>The record last copied from this one (Clone).</summary>
+Protected Property LastEntity As BaseMasterEntity
+
+''' <summary>The XML of a record: its row.</summary>
+Protected Function GetXML(ByVal entity As BaseEntity) As String
+    Return RowXML(entity)
+End Function
+
 ''' <summary>Tells the listeners of TPAlterNotification that this record was altered.</summary>
 Protected Sub FireTPAlterNotification(ByVal level As String)
     RaiseEvent TPAlterNotification(Me, level)

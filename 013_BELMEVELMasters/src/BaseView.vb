@@ -142,6 +142,11 @@ Public MustInherit Class BaseView
         Return BaseGetXML()
     End Function
 
+    ''' <summary>The rows of a view as XML.</summary>
+    Protected Function GetXML(ByVal view As BaseView) As String
+        Return view.BaseGetXML()
+    End Function
+
     ''' <summary>A new record of the view, on a new row.</summary>
     Protected Function BaseCreate() As IBaseEntity
         Dim entity As IBaseEntity = GetEntityFromDataRow(CreateRow())

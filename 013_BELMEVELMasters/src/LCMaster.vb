@@ -311,6 +311,22 @@ Public Class LCMaster
     End Function
 
 
+    ''' <summary>
+    ''' The child view of viewInterface whose rows match filter &amp; value (e.g. "LCID=" and this
+    ''' master's key): the view class of this library that implements it, built for this master;
+    ''' Nothing when the library has none.
+    ''' </summary>
+    Private Function CreateView(ByVal filter As String, ByVal value As String, ByVal viewInterface As Type) As Object
+        For Each t As Type In GetType(LCMaster).Assembly.GetTypes()
+            If viewInterface.IsAssignableFrom(t) AndAlso GetType(BaseView).IsAssignableFrom(t) AndAlso Not t.IsAbstract Then
+                Dim view As BaseView = CType(Activator.CreateInstance(t, Me), BaseView)
+                view.Filter = filter & value
+                Return view
+            End If
+        Next
+        Return Nothing
+    End Function
+
     Public ReadOnly Property CostingDetails() As ILCCostingDetailsView Implements ILCMaster.CostingDetails
         Get
             Return Me.CreateView("LCID=", Me.LCMasterID.ToString(), GetType(ILCCostingDetailsView))

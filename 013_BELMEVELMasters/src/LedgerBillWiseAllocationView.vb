@@ -31,6 +31,21 @@ Public Class LedgerBillWiseAllocationView
 
 #End Region
 
+#Region "Credit side and interest rules"
+    ''' <summary>True when the view's allocations are on the credit side.</summary>
+    Public Property ChildCredit() As Boolean Implements ILedgerBillWiseAllocationView.ChildCredit
+
+    <NonSerialized()> Private m_interestDetails As LedgerInterestDetailView
+
+    ''' <summary>The interest rules of the view's allocations.</summary>
+    Public ReadOnly Property InterestDetails() As ILedgerInterestDetailView Implements ILedgerBillWiseAllocationView.InterestDetails
+        Get
+            If m_interestDetails Is Nothing Then m_interestDetails = New LedgerInterestDetailView()
+            Return m_interestDetails
+        End Get
+    End Property
+#End Region
+
 #Region "Public Overridable Function"
     ''' <summary>
     ''' Allocation rows are linked to their ledger through the "LedgerID" field, which the

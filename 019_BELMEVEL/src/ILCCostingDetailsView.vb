@@ -3,4 +3,6 @@
 ''' </summary>
 Public Interface ILCCostingDetailsView
     Inherits IBaseChildView
+    ''' <summary>A new ILCCostingDetails row of the view.</summary>
+    Function GetNewEntity() As IBaseEntity
 End Interface

@@ -3,4 +3,6 @@
 ''' </summary>
 Public Interface ILCIndentInformationView
     Inherits IBaseChildView
+    ''' <summary>A new ILCIndentInformation row of the view.</summary>
+    Function GetNewEntity() As IBaseEntity
 End Interface

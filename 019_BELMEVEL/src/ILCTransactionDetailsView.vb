@@ -3,4 +3,6 @@
 ''' </summary>
 Public Interface ILCTransactionDetailsView
     Inherits IBaseChildView
+    ''' <summary>A new ILCTransactionDetails row of the view.</summary>
+    Function GetNewEntity() As IBaseEntity
 End Interface

@@ -3,4 +3,8 @@
 ''' </summary>
 Public Interface ILedgerBillWiseAllocationView
     Inherits IBaseChildView
+    ''' <summary>True when the view's allocations are on the credit side (validation marks each allocation so).</summary>
+    Property ChildCredit() As Boolean
+    ''' <summary>The interest rules of the view's allocations.</summary>
+    ReadOnly Property InterestDetails() As ILedgerInterestDetailView
 End Interface

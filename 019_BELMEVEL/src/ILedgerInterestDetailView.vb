@@ -3,4 +3,8 @@
 ''' </summary>
 Public Interface ILedgerInterestDetailView
     Inherits IBaseChildView
+    ''' <summary>The view that holds the rows.</summary>
+    ReadOnly Property View() As ILedgerInterestDetailView
+    ''' <summary>The rows of the view.</summary>
+    ReadOnly Property itsTable() As DataTable
 End Interface
