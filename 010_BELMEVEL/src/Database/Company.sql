@@ -791,3 +791,43 @@ CREATE TABLE StockGroup (
     ParentID int NULL
 )
 GO
+
+-- ===================================================================================
+-- 013 masters (set E): excise types of duty, types of item, cost-centre classes (name in
+-- column 0), group aliases, stock items' default ledgers, bill-wise interest rules, currency
+-- formats and rate lists, and the remote masters list data sync renames.
+-- ===================================================================================
+CREATE TABLE tblExciseTypeOfDuty (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, Description nvarchar(255) NULL, ShowInReport bit NOT NULL DEFAULT 0, ShowInInvoice bit NOT NULL DEFAULT 0, AliasName nvarchar(255) NULL, RemoteID nvarchar(50) NULL)
+GO
+CREATE TABLE tblTypeOfItem (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, RemoteID nvarchar(50) NULL)
+GO
+CREATE TABLE CostCentreClass (Name nvarchar(255) NULL, CostCentreClassID int IDENTITY(1,1) NOT NULL PRIMARY KEY)
+GO
+CREATE TABLE AliasAccountGroup (AliasAccountGroup_Id int IDENTITY(1,1) NOT NULL PRIMARY KEY, AccountGroupName int NULL, Name nvarchar(255) NULL)
+GO
+CREATE TABLE StockItemDefaultLedgerList (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, StockItemID int NULL, ListType int NULL, LEDGER_FROM_ITEM bit NOT NULL DEFAULT 0, TAX_CLASSIFICATION int NOT NULL DEFAULT 0)
+GO
+CREATE TABLE LedgerInterestDetail (LedgerInterestDetailID int IDENTITY(1,1) NOT NULL PRIMARY KEY, BillID int NULL, RoundLimit float NULL, InterestRate float NULL, ApplicableOn int NULL, InterestApplicableFrom int NULL, InterestFromDate datetime NULL, InterestToDate datetime NULL, Style int NULL, BalanceType int NULL, RoundType int NULL, FromType int NULL, Include bit NOT NULL DEFAULT 0)
+GO
+CREATE TABLE StandardExchangeRate (StandardExchangeRateID int IDENTITY(1,1) NOT NULL PRIMARY KEY, CurrencyID int NULL, ExchangeDate datetime NULL, MultiplyRate decimal(18,6) NULL, CurrencyString nvarchar(255) NULL)
+GO
+CREATE TABLE SellingExchangeRate (SellingExchangeRateID int IDENTITY(1,1) NOT NULL PRIMARY KEY, CurrencyID int NULL, ExchangeDate datetime NULL, MultiplyRate decimal(18,6) NULL, CurrencyString nvarchar(255) NULL)
+GO
+CREATE TABLE BuyingExchangeRate (BuyingExchangeRateID int IDENTITY(1,1) NOT NULL PRIMARY KEY, CurrencyID int NULL, ExchangeDate datetime NULL, MultiplyRate decimal(18,6) NULL, CurrencyString nvarchar(255) NULL)
+GO
+ALTER TABLE tblCurrency ADD DecimalPlaces int NOT NULL DEFAULT 2
+GO
+ALTER TABLE tblCurrency ADD DecimalPlacesForPrintingInWords int NOT NULL DEFAULT 2
+GO
+ALTER TABLE tblCurrency ADD InMillions bit NOT NULL DEFAULT 0
+GO
+ALTER TABLE tblCurrency ADD IsSuffix bit NOT NULL DEFAULT 0
+GO
+ALTER TABLE tblCurrency ADD HasSpace bit NOT NULL DEFAULT 0
+GO
+ALTER TABLE tblCurrency ADD DecimalSymbol nvarchar(5) NULL
+GO
+ALTER TABLE tblCurrency ADD RemoteID nvarchar(50) NULL
+GO
+CREATE TABLE RemoteMasters (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Type nvarchar(50) NULL, Name nvarchar(255) NULL, RemoteID nvarchar(50) NULL, AlterID int NOT NULL DEFAULT 0)
+GO
