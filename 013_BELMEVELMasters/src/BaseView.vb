@@ -142,6 +142,11 @@ Public MustInherit Class BaseView
         Return BaseGetXML()
     End Function
 
+    ''' <summary>The rows of a view as XML.</summary>
+    Protected Function GetXML(ByVal view As BaseView) As String
+        Return view.BaseGetXML()
+    End Function
+
     ''' <summary>A new record of the view, on a new row.</summary>
     Protected Function BaseCreate() As IBaseEntity
         Dim entity As IBaseEntity = GetEntityFromDataRow(CreateRow())
@@ -404,6 +409,15 @@ Public MustInherit Class BaseView
 
         Return GetViewQuery() & " WHERE " & m_filter
     End Function 'GetFileteredViewQuery
+
+    ''' <summary>
+    ''' The WHERE clause that keeps, of the rows of table a view query reads, those the view's filter
+    ''' selects ("" when the view has no filter).
+    ''' </summary>
+    Protected Function GetWhereClauseForChildsInViewsForEntity(ByVal table As String) As String
+        If String.IsNullOrEmpty(m_filter) Then Return ""
+        Return " WHERE " & m_filter
+    End Function
 
     Protected Overridable Function GetViewQuery() As String
 
