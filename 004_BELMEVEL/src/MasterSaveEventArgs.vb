@@ -14,6 +14,8 @@ Public Class MasterSaveEventArgs
     Public NewValue As String
     ''' <summary>Set when the save was cancelled; the after-save steps then do nothing.</summary>
     Public Cancel As Boolean
+    ''' <summary>The kind of row the save made (a new master or a changed one).</summary>
+    Public TransactionType As eSaveModeType
 
     Public Sub New()
     End Sub

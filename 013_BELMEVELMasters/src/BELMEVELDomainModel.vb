@@ -9,4 +9,12 @@ Public NotInheritable Class BELMEVELDomainModel
         Next
         Return Nothing
     End Function
+
+    ''' <summary>The same, made with the constructor that takes args.</summary>
+    Public Shared Function GetDomainObject(Of T)(ByVal ParamArray args() As Object) As T
+        For Each tp As Type In GetType(BELMEVELDomainModel).Assembly.GetTypes()
+            If tp.IsClass AndAlso Not tp.IsAbstract AndAlso GetType(T).IsAssignableFrom(tp) Then Return CType(Activator.CreateInstance(tp, args), T)
+        Next
+        Return Nothing
+    End Function
 End Class

@@ -43,6 +43,100 @@ Public Class frmMachineDefinition
     Public Event AfterMasterSave(ByVal sender As Object, ByVal e As MasterSaveEventArgs)
 #End Region
 
+#Region "Screen state"
+    ''' <summary>The module names the screen reports itself under (help, audit).</summary>
+    Private Const Major_Module_Masters As String = "Masters"
+    Private Const Masters_Machine_Module As String = "Machine"
+    ''' <summary>The master name and under-view list name a save is reported with.</summary>
+    Private Const Master_Machine As String = "Machine"
+    Private Const UnderView_Machine_Definition As String = "Machine Definition"
+    Private majorModuleName, minorModuleName As String
+    ''' <summary>True while the container selects the under-view entry itself; no save prompt then.</summary>
+    Private selectFromContainer As Boolean
+    ''' <summary>Set by a resize that should give TableLayoutPanel1 back its loaded width.</summary>
+    Private RestoreOnResize As Boolean
+    ''' <summary>TableLayoutPanel1's width as loaded.</summary>
+    Private Panel_1Width As Integer
+
+    ''' <summary>True when the screen is an MDI child shown maximized.</summary>
+    Private ReadOnly Property IsMDIChildMaximized() As Boolean
+        Get
+            Return IsMdiChild AndAlso WindowState = FormWindowState.Maximized
+        End Get
+    End Property
+
+    ''' <summary>The date boxes take input again.</summary>
+    Private Sub EnableControlsOnDateChecked(ByVal dateControls As List(Of Control))
+        For Each ctl As Control In dateControls
+            ctl.Enabled = True
+        Next
+    End Sub
+
+    ''' <summary>Shows which machine is on screen in the title ("New" for one not saved).</summary>
+    Private Sub SetSubTitle(ByVal obj As IMachineDefinition)
+        Title = Master_Machine & " - " & If(obj Is Nothing OrElse String.IsNullOrEmpty(obj.MACHINE_DEFINITION), "New", obj.MACHINE_DEFINITION)
+    End Sub
+
+    ''' <summary>Forgets the messages and key column of the last save; notes the panel's width.</summary>
+    Private Sub InitializeFormVariables()
+        genericMST = Nothing
+        genericAud = Nothing
+        identityColumnName = Nothing
+        Panel_1Width = TableLayoutPanel1.Width
+    End Sub
+
+    ''' <summary>
+    ''' Before the screen leaves the entry being typed: asks whether to save it (when a name was
+    ''' typed). False when the user cancels or the save fails; the list then goes back to lastIndex.
+    ''' </summary>
+    Private Function SaveIfSourceModified(ByVal lastIndex As Integer) As Boolean
+        If txtMachineDefinition.Text = String.Empty Then Return True
+        Select Case MessageBox.Show("Save the changes to " & txtMachineDefinition.Text & "?", Text, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
+            Case DialogResult.No
+                Return True
+            Case DialogResult.Yes
+                If Save() Then Return True
+        End Select
+        selectFromContainer = True
+        Try
+            If lastIndex < cmbUnderView.Items.Count Then cmbUnderView.SelectedIndex = lastIndex
+        Finally
+            selectFromContainer = False
+        End Try
+        Return False
+    End Function
+
+    ''' <summary>Fills the under-view list with the machine categories.</summary>
+    Private Sub BindCategoryTable(ByVal dt As DataTable)
+        cmbUnderView.DataSource = Nothing
+        cmbUnderView.DisplayMember = "MACHINE_CATEGORY"
+        cmbUnderView.ValueMember = "MACHINE_CATEGORY_ID"
+        cmbUnderView.DataSource = dt
+    End Sub
+
+    ''' <summary>The kind of the last save: a new machine (its insert messages were made) or a changed one.</summary>
+    Private Function GetTransactionType() As eSaveModeType
+        Return If(genericMST IsNot Nothing, eSaveModeType.Create, eSaveModeType.Alter)
+    End Function
+
+    ''' <summary>Opens the look-up screen of that name (a form of the loaded program) over this one.</summary>
+    Private Sub ShowNumericPopup(ByVal formName As String)
+        For Each asm As Reflection.Assembly In AppDomain.CurrentDomain.GetAssemblies()
+            Dim tp As Type = Nothing
+            Try
+                tp = asm.GetTypes().FirstOrDefault(Function(t) t.Name = formName AndAlso GetType(Form).IsAssignableFrom(t))
+            Catch ex As Reflection.ReflectionTypeLoadException
+            End Try
+            If tp IsNot Nothing Then
+                Using frm As Form = CType(Activator.CreateInstance(tp), Form)
+                    frm.ShowDialog(Me)
+                End Using
+                Return
+            End If
+        Next
+    End Sub
+#End Region
+
     Public Sub New()
         MyBase.New()
         InitializeComponent()

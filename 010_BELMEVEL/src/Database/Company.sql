@@ -567,6 +567,10 @@ GO
 CREATE TABLE Machine (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, mdl_code nvarchar(50) NULL)
 GO
 
+-- Machine categories (013 frmMachineDefinition's under-view list).
+CREATE TABLE MACHINE_CATEGORY (MACHINE_CATEGORY_ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, MACHINE_CATEGORY nvarchar(255) NULL, CATEGORY_TYPE int NULL)
+GO
+
 -- Scenarios and the primary voucher types they include or exclude (013 frmScenario).
 CREATE TABLE tblScenario (
     PkScenarioID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
