@@ -43,4 +43,6 @@ Public Module GlobalX
         Return Nothing
     End Function
 #End Region
+    ''' <summary>The master screen loaded last.</summary>
+    Public LastLoadedForm As Form
 End Module

@@ -44,12 +44,15 @@ Public Class MachineDefinition
     End Property
     Public Property Description As String Implements IMachineDefinition.Description
         Get
-
+            Return mDescription
         End Get
         Set(ByVal Value As String)
-
+            mDescription = Value
         End Set
     End Property
+    Private mDescription As String
+    ''' <summary>The machine's key in the Machine table (what a sequence stores for it).</summary>
+    Public Property XMachine As Integer
     Public Property Vendor As ILedger Implements IMachineDefinition.Vendor
         Get
 

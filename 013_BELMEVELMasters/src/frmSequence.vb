@@ -8,7 +8,7 @@ Imports System.ComponentModel
 Imports Common.BusinessLogic
 Imports Common.Interfaces
 Imports log4net
-Imports Common.UtilityMethods
+Imports BELMEVEL.UtilityMethods
 
 #End Region
 
@@ -21,6 +21,77 @@ Public Class frmSequence
 #Region "Variables"
     Dim sequence As ISequence 'Declare an instance of the Business Logic object for the GUI
 
+#End Region
+
+#Region "Screen state"
+    ''' <summary>The process the screen carries out (its security key).</summary>
+    Private Property ProcessID As EnumGUIProcess
+    ''' <summary>Whether the key fields take input (Disabled while a new entry is made).</summary>
+    Private Property ShowKeyFields_Master As Common.Enumerations.Enabled_Disabled
+    ''' <summary>The under-view list's current view ("NewSequence" keeps the list as it is).</summary>
+    Private Property CurrentView As String = ""
+
+    ''' <summary>The preferences of the current user.</summary>
+    Private ReadOnly Property UserPreferences() As UserPreferences
+        Get
+            Return New UserPreferences()
+        End Get
+    End Property
+
+    ''' <summary>The screen edits seq from now on: its values are shown.</summary>
+    Private Sub BindToSequenceObject(ByVal seq As ISequence)
+        sequence = seq
+        txtSequenceNumber.Text = seq.SequenceNumber
+        txtDescription.Text = seq.Description
+        txtNoOfMachines.Text = CStr(seq.NoOfMachines)
+        txtMachineTime.Text = CStr(seq.MachineTime)
+        txtQueueTime.Text = CStr(seq.QueueTime)
+        txtMoveTime.Text = CStr(seq.MoveTime)
+        txtCycleTime.Text = CStr(seq.CycleTime)
+        txtPercentNextStart.Text = CStr(seq.PercentNextStart)
+        txtQuantityNextStart.Text = CStr(seq.QuantityNextStart)
+        Dim wc As WorkCenter = TryCast(seq.WorkCenter, WorkCenter)
+        cboWorkCenter.Value = If(wc Is Nothing, Nothing, CObj(wc.XWorkCenter))
+        FillcboMachine()
+        Dim md As MachineDefinition = TryCast(seq.Machine, MachineDefinition)
+        cboMachine.Value = If(md Is Nothing, Nothing, CObj(md.XMachine))
+        Dim cs As Sequence = TryCast(seq.Sequence, Sequence)
+        cboSequence.Value = If(cs Is Nothing, Nothing, CObj(cs.XSequence))
+    End Sub
+
+    ''' <summary>Puts the screen's values into seq.</summary>
+    Private Sub BindToBusinessObject(ByVal seq As ISequence)
+        seq.SequenceNumber = txtSequenceNumber.Text
+        seq.Description = txtDescription.Text
+        If cboWorkCenter.SelectedItem IsNot Nothing Then seq.WorkCenter = cboWorkCenter.SelectedItem
+        seq.Machine = cboMachine.SelectedItem
+        If IsNumeric(txtNoOfMachines.Text) Then seq.NoOfMachines = CInt(txtNoOfMachines.Text)
+        If IsNumeric(txtMachineTime.Text) Then seq.MachineTime = CInt(txtMachineTime.Text)
+        If IsNumeric(txtQueueTime.Text) Then seq.QueueTime = CInt(txtQueueTime.Text)
+        If IsNumeric(txtMoveTime.Text) Then seq.MoveTime = CInt(txtMoveTime.Text)
+        If IsNumeric(txtCycleTime.Text) Then seq.CycleTime = CInt(txtCycleTime.Text)
+        If IsNumeric(txtPercentNextStart.Text) Then seq.PercentNextStart = CInt(txtPercentNextStart.Text)
+        If IsNumeric(txtQuantityNextStart.Text) Then seq.QuantityNextStart = CInt(txtQuantityNextStart.Text)
+        seq.Sequence = cboSequence.SelectedItem
+        seq.NextRunSequence = cboNextRunSequence.SelectedItem
+    End Sub
+
+    ''' <summary>Shows seq on the screen, as when it is picked in the under-view list.</summary>
+    Private Sub cmbUnderView_Navigation(ByVal seq As ISequence)
+        BindToSequenceObject(seq)
+        Button.CheckFormControls(Me)
+    End Sub
+
+    ''' <summary>The under-view choices of a search ("name=value" pairs joined by ';').</summary>
+    Private Function ProcessUnderviewString(ByVal underViews As String) As Dictionary(Of String, String)
+        Dim result As New Dictionary(Of String, String)
+        If String.IsNullOrEmpty(underViews) Then Return result
+        For Each pair As String In underViews.Split(";"c)
+            Dim at As Integer = pair.IndexOf("="c)
+            If at > 0 Then result(pair.Substring(0, at).Trim()) = pair.Substring(at + 1).Trim()
+        Next
+        Return result
+    End Function
 #End Region
 
 #Region "Event Handlers"
@@ -230,7 +301,7 @@ Public Class frmSequence
         Try
 
             BindToBusinessObject(sequence)
-            sequence.SaveAs(ItemName:=newName)
+            sequence.SaveAs(newName)
 
         Catch Ex As Exception
             BELMEVELLogger.LogSoftwareException(Ex)

@@ -571,6 +571,50 @@ GO
 CREATE TABLE MACHINE_CATEGORY (MACHINE_CATEGORY_ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, MACHINE_CATEGORY nvarchar(255) NULL, CATEGORY_TYPE int NULL)
 GO
 
+-- Work centres and the machines in them (013 frmWorkCenter, frmSequence).
+CREATE TABLE WorkCenter (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Name nvarchar(255) NULL,
+    Description nvarchar(255) NULL,
+    Outsourced bit NULL,
+    EffectiveCapacity decimal(18,4) NULL,
+    Overloaded decimal(18,4) NULL,
+    Overtime decimal(18,4) NULL,
+    NumberOfShifts int NULL,
+    HoursPerShift decimal(18,4) NULL,
+    ShiftStartTime nvarchar(20) NULL
+)
+GO
+CREATE TABLE WorkCenterMachine (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    WorkCenterID int NOT NULL,
+    MachineID int NOT NULL,
+    Hours decimal(18,4) NULL,
+    Utilization decimal(18,4) NULL,
+    Efficiency decimal(18,4) NULL
+)
+GO
+
+-- Sequences: the stages of a process (013 frmSequence).
+CREATE TABLE [Sequence] (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Name int NULL,
+    SequenceNumber nvarchar(50) NULL,
+    Description nvarchar(255) NULL,
+    WorkCenterID int NULL,
+    MachineID int NULL,
+    NoOfMachines decimal(18,4) NULL,
+    MachineTime decimal(18,4) NULL,
+    QueueTime decimal(18,4) NULL,
+    MoveTime decimal(18,4) NULL,
+    CycleTime decimal(18,4) NULL,
+    PercentNextStart decimal(18,4) NULL,
+    QuantityNextStart decimal(18,4) NULL,
+    ConcurrentSequenceID int NULL,
+    NextRunSequenceID int NULL
+)
+GO
+
 -- Scenarios and the primary voucher types they include or exclude (013 frmScenario).
 CREATE TABLE tblScenario (
     PkScenarioID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
