@@ -1,5 +1,7 @@
 Public Class Constants
     ' Messages of the master screens (shown through ErrorHandler.CleanString).
+    ''' <summary>Starts the under-view entry of a master not saved yet.</summary>
+    Public Const MSG_NEW As String = "<New> "
     Public Const ERR_LOAD As String = "The data could not be loaded."
     Public Const ERR_SAVE As String = "The data could not be saved."
     Public Const UI_CANT_DEL As String = "This record is in use and cannot be deleted."

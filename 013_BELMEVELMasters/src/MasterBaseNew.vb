@@ -375,6 +375,32 @@ Public Class MasterBaseNew
         cmbUnderView.DataSource = dt
     End Sub
 
+    ''' <summary>Lists the masters of that kind (its table: ID, Name) in the under-view list.</summary>
+    Protected Sub FillUnderView(ByVal type As Masters.FeatureEntryType)
+        FillUnderViewCombo("SELECT ID, Name FROM [" & type.ToString().Substring(2) & "] ORDER BY Name", "Name", "ID")
+    End Sub
+
+    ''' <summary>
+    ''' Selects entry ID of the under-view list (with ID -1, the entry named name; without such an
+    ''' entry, a new one, MSG_NEW and name, is added) and keeps its ID (0 for a new one) in Tag.
+    ''' </summary>
+    Protected Sub FillcmbUnderView(ByVal type As Masters.FeatureEntryType, ByVal name As String, ByVal ID As Integer)
+        If TypeOf cmbUnderView.DataSource IsNot DataTable Then FillUnderView(type)
+        Dim dt As DataTable = CType(cmbUnderView.DataSource, DataTable)
+        Dim found As DataRow = Nothing
+        For Each r As DataRow In dt.Rows
+            If If(ID > -1, CInt(r("ID")) = ID, Convert.ToString(r("Name")) = name) Then found = r : Exit For
+        Next
+        If found Is Nothing Then
+            found = dt.NewRow()
+            found("ID") = 0
+            found("Name") = MSG_NEW & name
+            dt.Rows.Add(found)
+        End If
+        cmbUnderView.SelectedValueSilent = found("ID")
+        cmbUnderView.Tag = CInt(found("ID"))
+    End Sub
+
     ''' <summary>Shows a message against a control.</summary>
     Protected Sub ShowInGrid(ByVal ctl As Control, ByVal message As String)
         SetError(ctl, message)

@@ -26,6 +26,7 @@ Partial Class frmWorkCenter
 	'Do not modify it using the code editor.
 	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
+        Me.grd = New GridExtensions.DataEntryGrid
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmWorkCenter))
         Me.txtDescription = New Landevel.UI.XpTextBoxFilter
         Me.txtWorkCenter = New Landevel.UI.XpTextBoxFilter
@@ -171,6 +172,9 @@ Partial Class frmWorkCenter
         '
         resources.ApplyResources(Me.Panel1, "Panel1")
         Me.Panel1.Controls.Add(Me.TableLayoutPanel1)
+        Me.grd.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.grd.Name = "grd"
+        Me.Panel1.Controls.Add(Me.grd)
         Me.Panel1.Name = "Panel1"
         '
         'TableLayoutPanel1

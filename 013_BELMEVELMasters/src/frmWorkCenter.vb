@@ -15,7 +15,7 @@ Partial Public Class frmWorkCenter
     ''' The record being edited. It is replaced whenever a positive ID is selected, and every
     ''' Validating handler below reads it.
     ''' </summary>
-    Private workcenter As IWorkCenter
+    Private workcenter As IWorkCenter = New WorkCenter()
 
     ''' <summary>
     ''' Data row i of the grid is row i + StartRow, so the first machine lands on row 3, below the
@@ -125,6 +125,92 @@ Partial Public Class frmWorkCenter
 
 #End Region
 
+#Region " Screen helpers "
+
+    ''' <summary>Tells the screen when the company's features change.</summary>
+    Private trackChanges As TrackFeaturesChanges
+
+    ''' <summary>A machine of the Machine table, none picked yet.</summary>
+    Private Function GetNewMachine() As IMachine
+        Return New Machine()
+    End Function
+
+    ''' <summary>The grid columns' tool tips: a machine's DB headers, in column order.</summary>
+    Private Function GetMachineDBHeaders() As String()
+        Return GetNewMachine().GetDBHeaders()
+    End Function
+
+    ''' <summary>Lays the grid out for that kind of entry: the machine columns with their headers.</summary>
+    Private Sub InitExtension(ByVal type As EDataEntryType)
+        grd.ColCount = ECOL.Efficiency
+        grd.SetHeaderName(ECOL.Machine, "Machine")
+        grd.SetHeaderName(ECOL.Hours, "Hours")
+        grd.SetHeaderName(ECOL.Utilization, "Utilization")
+        grd.SetHeaderName(ECOL.Efficiency, "Efficiency")
+    End Sub
+
+    ''' <summary>Shows the entry panel with the name box.</summary>
+    Private Sub FillLayoutMain()
+        pnlOuterSub.Visible = True
+        pnlMasterName.Visible = True
+    End Sub
+
+    ''' <summary>Sets the mode from the entry on screen: altering a stored one, else creating.</summary>
+    Private Sub Init()
+        IsAddMode = Not (CInt(If(Me.ID, 0)) > 0)
+        ModeCA = If(IsAddMode, eSaveModeType.Create, eSaveModeType.Alter)
+    End Sub
+
+    ''' <summary>The work centre stored under that key.</summary>
+    Private Function GetWorkCenterById(ByVal id As Integer) As IWorkCenter
+        Return New WorkCenter(id)
+    End Function
+
+    ''' <summary>Shows in the title whether an entry is being created or which one is shown.</summary>
+    Private Sub UpdateStatusBar(ByVal bNew As Boolean, ByVal id As Integer)
+        Title = If(bNew, "Create Mode", "Display / Edit Mode (" & id & ")")
+    End Sub
+
+    ''' <summary>Saves a copy of the work centre under newName.</summary>
+    Private Function InSaveQuery(ByVal newName As String) As Boolean
+        If Not workcenter.SetWorkCenterName(newName) Then Return False
+        workcenter.SaveAs(newName)
+        Return True
+    End Function
+
+    ''' <summary>Refuses the name typed (blank or another work centre's): the box keeps the focus.</summary>
+    Private Sub NonExistingNameError(ByVal e As CancelEventArgs, ByVal ctl As Control)
+        e.Cancel = True
+        NotifyUser("This name is empty or is taken by another work centre.", ctl, True)
+    End Sub
+
+    ''' <summary>Tells the user the value typed cannot be taken.</summary>
+    Private Sub NotifyAlreadyTaken(ByVal e As CancelEventArgs, ByVal ctl As Control)
+        NotifyUser("This value cannot be taken.", ctl, False)
+    End Sub
+
+    ''' <summary>Asks for a name and shows the master of that kind with it.</summary>
+    Private Sub MySearchMaster(ByVal type As FeatureEntryType)
+        Dim name As String = InputBox("Name", Text)
+        If name = "" Then Return
+        MyBase.FillUnderView(type)
+        For Each r As DataRow In CType(cmbUnderView.DataSource, DataTable).Rows
+            If String.Compare(Convert.ToString(r("Name")), name, True) = 0 Then
+                FillcmbUnderView(CInt(r("ID")))
+                cmbUnderView_SelectedIndexChanged(cmbUnderView, EventArgs.Empty)
+                Return
+            End If
+        Next
+    End Sub
+
+    ''' <summary>The other open master screens refresh their lists (they may list masters of that kind).</summary>
+    Private Sub SetUnderViewOfChild(ByVal type As FeatureEntryType)
+        For Each frm As Form In Application.OpenForms
+            If frm IsNot Me AndAlso TypeOf frm Is MasterBaseNew Then CType(frm, MasterBaseNew).SynchronizeData()
+        Next
+    End Sub
+#End Region
+
     Private Sub frmWorkCenter_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         InitExtension(EDataEntryType.Type1)
         grd.ColorAlternatingRows = True
@@ -211,7 +297,9 @@ Partial Public Class frmWorkCenter
     End Sub
 
     Public Sub CreateNew() Implements IDataEntry.CreateNew
-
+        workcenter = New WorkCenter()
+        MapDetails()
+        MyBase.CreateNew()
     End Sub
 
     Private Function InternalSave() As Boolean
@@ -238,6 +326,11 @@ Partial Public Class frmWorkCenter
     End Sub
 
     Public Function Save() As Boolean Implements IDataEntry.Save
+        workcenter.Save()
+        LastSavedRecordID = CType(workcenter, WorkCenter).XWorkCenter
+        Me.ID = LastSavedRecordID
+        NewAndDirty = True
+        Return True
     End Function
 
     Public Function SaveAs() As Boolean Implements IDataEntry.SaveAs
