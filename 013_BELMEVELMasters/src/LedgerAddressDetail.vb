@@ -395,6 +395,19 @@ Public Class LedgerAddressDetail
             Return Row IsNot Nothing AndAlso (Row.RowState = DataRowState.Added OrElse Row.RowState = DataRowState.Modified)
         End Get
     End Property
+
+    ''' <summary>The error of the last save that failed; Nothing when none.</summary>
+    Public ReadOnly Property [Error]() As ErrorInfo Implements ILedgerAddressDetail.Error
+
+    ''' <summary>Saves the detail under the ledger its LedgerID names.</summary>
+    Public Overloads Function Save() As Boolean Implements ILedgerAddressDetail.Save
+        Return InternalSave(CInt(GetColumnValue("LedgerID", 0)))
+    End Function
+
+    ''' <summary>Saves a copy under newName for the ledger its LedgerID names.</summary>
+    Public Function SaveAs(ByVal newName As String) As Boolean Implements ILedgerAddressDetail.SaveAs
+        Return InternalSaveAs(CInt(GetColumnValue("LedgerID", 0)), newName)
+    End Function
 #End Region
 
 End Class

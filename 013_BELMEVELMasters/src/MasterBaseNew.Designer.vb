@@ -37,6 +37,8 @@ Partial Class MasterBaseNew
     ''' </summary>
     Protected WithEvents TableLayoutPanel As System.Windows.Forms.TableLayoutPanel
     Protected WithEvents bsiSave As DevExpress.XtraBars.BarSubItem
+    ''' <summary>The screen's toolbar of master commands.</summary>
+    Protected WithEvents MasterToolbar As System.Windows.Forms.ToolStrip
 #Region " Windows Form Designer generated code "
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -47,6 +49,7 @@ Partial Class MasterBaseNew
         Me.txtName = New System.Windows.Forms.TextBox
         Me.TableLayoutPanel = New System.Windows.Forms.TableLayoutPanel
         Me.bsiSave = New DevExpress.XtraBars.BarSubItem
+        Me.MasterToolbar = New System.Windows.Forms.ToolStrip
         Me.pnlMasterName.SuspendLayout()
         Me.SuspendLayout()
         '

@@ -12,6 +12,15 @@ Public NotInheritable Class UtilityMember
     End Sub
 
     ''' <summary>
+    ''' Shows each toolbar key that has an icon with its icon and its text.
+    ''' </summary>
+    Public Shared Sub UpdateToolbarText(ByVal toolbar As ToolStrip)
+        For Each item As ToolStripItem In toolbar.Items
+            If item.Image IsNot Nothing Then item.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Number conversions.
     ''' </summary>
     Public NotInheritable Class NumberSet

@@ -341,6 +341,63 @@ Partial Public Class frmAddress
        Private Sub FillUnderViewCombo()
        End Sub
 
+       ''' <summary>
+       ''' True while an existing entry is on screen (not create mode); set by ToggleCreateMode.
+       ''' </summary>
+       Private Property EntryMode As Boolean
+
+       ''' <summary>
+       ''' True in alter mode, where Save leaves the entry alone.
+       ''' </summary>
+       Private ReadOnly Property AlterData As Boolean
+           Get
+               Return EntryMode
+           End Get
+       End Property
+
+       ''' <summary>
+       ''' Enables or disables the create-new button of the control panel.
+       ''' </summary>
+       Private Sub AllowNewButton(ByVal bAllow As Boolean)
+           Me.ShowCreateNew = bAllow
+       End Sub
+
+       ''' <summary>
+       ''' Shows the detail's values in the fields.
+       ''' </summary>
+       Private Sub BindFields(ByVal detail As ILedgerAddressDetail)
+           Me.txtAddressName.Text = detail.Name
+           Me.txtContactPerson.Text = detail.Contact
+           Me.txtCompanyName.Text = detail.CompanyName
+           Me.txtCity.Text = detail.City
+           Me.cboState.Text = detail.State
+           Me.txtPinCode.Text = detail.Pin
+           Me.txtCountry.Text = detail.Country
+           Me.txtBusinessPhone.Text = detail.Phone
+           Me.txtFax.Text = detail.Fax
+           Me.txtEMail.Text = detail.EMail
+           Me.meAddress.Text = detail.Address
+           Me.txtJobTitle.Text = detail.JobTitle
+           Me.txtDepartment.Text = detail.Department
+           Me.txtBusinessPhone2.Text = detail.Phone2
+           Me.txtMobile.Text = detail.Mobile
+           If detail.Anniversary <> Date.MinValue Then Me.dtAnniversary.Value = detail.Anniversary
+           If detail.Birthdate <> Date.MinValue Then Me.dtBirthday.Value = detail.Birthdate
+           Me.txtHomePhone.Text = detail.HomePhone
+           Me.txtHomePhone2.Text = detail.HomePhone2
+       End Sub
+
+       ''' <summary>
+       ''' Passes the focus through every field, so each one's Validating copies its value into
+       ''' Address.
+       ''' </summary>
+       Private Sub FocusFields()
+           For Each ctl As Control In New Control() {txtAddressName, txtContactPerson, txtCompanyName, txtCity, cboState, txtPinCode, txtCountry, txtBusinessPhone, txtFax, txtEMail, meAddress, txtJobTitle, txtDepartment, txtBusinessPhone2, txtMobile, dtAnniversary, dtBirthday, txtHomePhone, txtHomePhone2}
+               ctl.Focus()
+           Next
+           Me.ValidateChildren()
+       End Sub
+
 
        ''' <summary>
        ''' The same pattern applies to every field. Limits are checked only while Draw is False,

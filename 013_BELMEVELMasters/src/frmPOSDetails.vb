@@ -34,6 +34,14 @@ Public Class frmPOSDetails
     Private vt As IVoucherType
     Private PurchaseAccountingMethod As Object
     Private PosMethod As Object
+    ''' <summary>The price level the POS voucher type is looked up with (none chosen yet).</summary>
+    Private priceLevel As Object
+    ''' <summary>The accept handlers for adding and for altering, and the voucher type the dialog was accepted with.</summary>
+    Private hAdd As AcceptEventHandler
+    Private hAlter As AcceptEventHandler
+    Public ClosingVch As Object
+    ''' <summary>The ledger list entry that removes the row it is picked in.</summary>
+    Private Const KEY_DELETE_CONTRA As String = "<Delete>"
 
     ''' <summary>
     ''' Both add and alter go through the same accept handler. SalesMethod and PosMethod are copied
@@ -193,7 +201,7 @@ Public Class frmPOSDetails
             sAddItem = New ListItem("<Add New Ledger>", -1).ToString
 
             For Each objLedger As ledger In vt.Settings_Setup.SalesLedgerCollection
-                s = s & objLedger.ledname & ";"
+                s = s & objLedger.Name & ";"
 
             Next
             If Not s = "" Then
@@ -207,6 +215,28 @@ Public Class frmPOSDetails
             Log.Write(Me.Text + " GetSalesLedgersDatatable()", ex)
         End Try
     End Function
+
+    ''' <summary>
+    ''' The voucher type named name, given the sales and POS methods the dialog works with;
+    ''' Nothing when no voucher type has that name.
+    ''' </summary>
+    Private Function FindVT(ByVal name As String, ByVal salesMethod As Object, ByVal priceLevel As Object, ByVal posMethod As Object) As IVoucherType
+        For Each t As IVoucherType In New VoucherTypeView(True)
+            If String.Equals(t.Name, name, StringComparison.OrdinalIgnoreCase) Then
+                t.SalesMethod = salesMethod
+                t.PosMethod = posMethod
+                Return t
+            End If
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Starts a partial update of the collection collName over the table tableName.
+    ''' </summary>
+    Private Sub StartPartialUpdation(ByVal collName As String, ByVal tableName As String)
+        pPCs.Tables(collName) = tableName
+    End Sub
 
     Private Sub frmPOSDetailsNew_FormClosing(ByVal sender As System.Object, _
                                             ByVal e As System.Windows.Forms.FormClosingEventArgs) _

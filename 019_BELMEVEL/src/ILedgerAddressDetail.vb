@@ -67,4 +67,10 @@ Public Interface ILedgerAddressDetail
     ReadOnly Property DetailId() As Integer
     ''' <summary>True when the detail has changes not saved yet.</summary>
     ReadOnly Property IsDirty() As Boolean
+    ''' <summary>The error of the last load or save that failed; Nothing when none.</summary>
+    ReadOnly Property [Error]() As ErrorInfo
+    ''' <summary>Saves the detail under its ledger; False when it could not.</summary>
+    Overloads Function Save() As Boolean
+    ''' <summary>Saves a copy of the detail under newName; False when it could not.</summary>
+    Shadows Function SaveAs(ByVal newName As String) As Boolean
 End Interface
