@@ -24,6 +24,8 @@ Public Class Constants
     Public Const AUTO_INCREMENT_START As Integer = 1
     ''' <summary>ID of the primary stock group (the root of the stock groups).</summary>
     Public Const PRIMARY_STOCK_GROUP_ID As Integer = 1
+    ''' <summary>The master ID that stands for "no master": a screen given it creates a new entry.</summary>
+    Public Const PRIMARYCONNECTIONID As Integer = 0
     ' Column names of the stock item row (StockItem).
     Public Const STOCKITEM_ADDITIONALUNITS As String = "Additionalunits"
     Public Const STOCKITEM_BASEUNITS As String = "Baseunits"

@@ -1240,6 +1240,15 @@ Partial Public Class Ledger
         End Set
     End Property
 
+    Public Shadows Property GUID() As String Implements ILedger.GUID
+        Get
+            Return CStr(GetColumnValue("GUID", ""))
+        End Get
+        Set(ByVal value As String)
+            SetColumnValue("GUID", value)
+        End Set
+    End Property
+
     Public Sub SetField(ByVal fieldName As String, ByVal value As Object) Implements ILedger.SetField
         SetColumnValue(fieldName, value)
     End Sub

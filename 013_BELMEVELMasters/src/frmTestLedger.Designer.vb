@@ -3,6 +3,12 @@ Partial Class frmTestLedger
 
 #Region "  Windows Form Designer generated code  "
     Friend WithEvents pnlDutyHead As System.Windows.Forms.Panel
+    Friend WithEvents rdoType As Landevel.UI.XpRadioButton
+    Friend WithEvents pnlNew As System.Windows.Forms.Panel
+    Friend WithEvents NavigationStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents AppendNItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SearchItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BottomtoolStrip As System.Windows.Forms.ToolStrip
     Friend WithEvents cboDutyHead As BELMEVEL.UI.Controls.AutoCompleteCombo
     Friend WithEvents lblDutyHead As System.Windows.Forms.Label
     Private WithEvents chkCommissionOnRealisation As Landevel.UI.XpCheckBox
@@ -1138,6 +1144,29 @@ Partial Class frmTestLedger
         resources.ApplyResources(Me, "$this")
         Me.KeyPreview = True
         Me.Name = "frmTestLedger"
+        '
+        'rdoType, the navigation panel (append and search) and the bottom toolbar
+        '
+        Me.rdoType = New Landevel.UI.XpRadioButton()
+        Me.rdoType.Name = "rdoType"
+        Me.rdoType.Visible = False
+        Me.AppendNItem = New System.Windows.Forms.ToolStripButton("Add")
+        Me.AppendNItem.Name = "AppendNItem"
+        Me.SearchItem = New System.Windows.Forms.ToolStripButton("Search")
+        Me.SearchItem.Name = "SearchItem"
+        Me.NavigationStrip = New System.Windows.Forms.ToolStrip(Me.AppendNItem, Me.SearchItem)
+        Me.NavigationStrip.Name = "NavigationStrip"
+        Me.pnlNew = New System.Windows.Forms.Panel()
+        Me.pnlNew.Name = "pnlNew"
+        Me.pnlNew.Dock = System.Windows.Forms.DockStyle.Top
+        Me.pnlNew.Height = 25
+        Me.pnlNew.Controls.Add(Me.NavigationStrip)
+        Me.BottomtoolStrip = New System.Windows.Forms.ToolStrip()
+        Me.BottomtoolStrip.Name = "BottomtoolStrip"
+        Me.BottomtoolStrip.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.Controls.Add(Me.rdoType)
+        Me.Controls.Add(Me.pnlNew)
+        Me.Controls.Add(Me.BottomtoolStrip)
         Me.TableLayoutPanel.SetColumnSpan(Me, 2)
         Me.Controls.SetChildIndex(Me.Panel4, 0)
         Me.Controls.SetChildIndex(Me.barDockControlLeft, 0)

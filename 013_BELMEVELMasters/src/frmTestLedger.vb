@@ -70,6 +70,131 @@ Partial Public Class frmTestLedger
     Private oDRCRValue As DRCRValues
     Private dtGroups As DataTable
     Private hwd As Integer
+    ''' <summary>The feature whose addresses DeleteTemporaryAddress removes.</summary>
+    Private AddressFeature As ClsCommon.eAddressFeatureType
+    ''' <summary>The service tax categories the service tax list offers.</summary>
+    Private ServiceTaxCategory As New List(Of BELMEVEL.datalayer.ServiceTaxClass)
+    ''' <summary>The closing balances of the closing balance grid.</summary>
+    Private mClosingBalanceDataTable As New DataTable
+    ''' <summary>The screen's size when it opens.</summary>
+    Private ReadOnly DefaultFormSize As New Size(800, 600)
+    Private mDataTables As New LedgerTables
+
+    ''' <summary>
+    ''' The lookup tables of the screen's lists: the interest calculation methods (Name, ID) and
+    ''' the closing balances.
+    ''' </summary>
+    Private NotInheritable Class LedgerTables
+        Public ReadOnly CalculationMethodDataTable As New DataTable
+        Public ReadOnly ClosingBalance As New DataTable
+
+        Public Sub New()
+            CalculationMethodDataTable.Columns.Add("Name", GetType(String))
+            CalculationMethodDataTable.Columns.Add("ID", GetType(Integer))
+        End Sub
+    End Class
+
+    ''' <summary>The connection string of the company database.</summary>
+    Private ReadOnly Property DefaultConnection As String
+        Get
+            Return SqlClientConnectionString(GetDatabase())
+        End Get
+    End Property
+
+    ''' <summary>The ID of the ledger on screen.</summary>
+    Private ReadOnly Property mID As Integer
+        Get
+            Return RDo.LedgerID
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Builds the working tables: the ledger rows (the ledger's fields, its opening balance and
+    ''' Dr/Cr) and the group rows.
+    ''' </summary>
+    Private Sub Initialize()
+        setColumns()
+        mLedgerDataTable = m_ledger.Clone()
+        mLedgerDataTable.Columns.Add("Opening Balance", GetType(Decimal))
+        mLedgerDataTable.Columns.Add("Dr/Cr", GetType(Integer))
+        mGroupDataTable = New DataTable
+        mGroupDataTable.Columns.Add("ID", GetType(Integer))
+        mGroupDataTable.Columns.Add("Name", GetType(String))
+    End Sub
+
+    ''' <summary>
+    ''' The ledger row table's columns, one per ledger field.
+    ''' </summary>
+    Private Sub setColumns()
+        m_ledger = New DataTable
+        For Each col As String In New String() {"ID", "BankDetailsID", "GroupsID", "InterestDetailsRangeID", "LastModifiedBy", "Name", "ParentID", "ExciseDetailsID", "Alias"}
+            m_ledger.Columns.Add(col)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Loads the feature's masters: for ledgers, every ledger into the ledger rows and the
+    ''' groups into the group rows.
+    ''' </summary>
+    Private Sub GetAllMasters(ByVal feature As eFeatures)
+        Select Case feature
+            Case eFeatures.efLedger
+                Dim db As New DBMisc()
+                For Each r As DataRow In db.GetDataTableSQL("SELECT ID, Name, ParentID FROM Ledger").Rows
+                    Dim row As DataRow = mLedgerDataTable.NewRow()
+                    row("ID") = r("ID")
+                    row("Name") = r("Name")
+                    row("ParentID") = r("ParentID")
+                    row("Opening Balance") = 0D
+                    row("Dr/Cr") = 0
+                    mLedgerDataTable.Rows.Add(row)
+                Next
+                mGroupDataTable.Merge(db.GetDataTableSQL("SELECT ID, Name FROM [Group]"))
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' The company's features changed: the feature-dependent parts take their state again.
+    ''' </summary>
+    Private Sub SetFeaturesChanged()
+        setStateOfVAT()
+        setStateOfServiceTax()
+        setStateOfTDSApplicable()
+        setStateOfTCSApplicable()
+    End Sub
+
+    ''' <summary>
+    ''' With bAdd, the ledger on screen is added to the ledger rows whose balances are kept.
+    ''' </summary>
+    Private Sub AddLedgerForMaintainBalance(ByVal bAdd As Boolean)
+        If bAdd Then RefreshLedgerDatatable()
+    End Sub
+
+    ''' <summary>
+    ''' The maintain-balance choice was shown or hidden: the bill-wise details follow it.
+    ''' </summary>
+    Private Sub MaintainBalance_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs)
+        setStateOfMaintainBillwiseDetails(CType(sender, Control).Visible)
+    End Sub
+
+    ''' <summary>
+    ''' Enables or disables the two upper options of the navigation strip (append and search).
+    ''' </summary>
+    Private Sub ToolbarCommon(ByVal bEnable As Boolean)
+        AppendNItem.Enabled = bEnable
+        SearchItem.Enabled = bEnable
+    End Sub
+
+    ''' <summary>
+    ''' Makes oLedger the screen's ledger at the given list position and row, and reads its
+    ''' opening balance and Dr/Cr from that row.
+    ''' </summary>
+    Private Sub SetObjectAndGetDRCR(ByVal oLedger As ILedger, ByVal sName As String, ByVal iPosition As Integer, ByVal iRecord As Integer)
+        RDo.Ledger = oLedger
+        PositionIndex = iPosition
+        RecordPosition = iRecord
+        UpdateOCrDrValue()
+    End Sub
 
     Public Sub New()
         MyBase.New()
@@ -121,7 +246,7 @@ Partial Public Class frmTestLedger
         ledger = ledger.CreateNewTemplate(Nothing)
 
         'key var
-        ledger.Guid = Guid.NewGuid()
+        ledger.Guid = System.Guid.NewGuid().ToString
         'display variable
         ledger.ID = 0
 

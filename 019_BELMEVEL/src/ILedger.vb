@@ -304,6 +304,8 @@ Public Interface ILedger
     Property ParentID() As Integer
     Property ExCiseDetailsID() As Integer
     Property GroupNo() As Integer
+    ''' <summary>The ledger's key across companies; a new ledger is given a fresh one.</summary>
+    Shadows Property GUID() As String
     ''' <summary>Sets a column of the ledger row by its name.</summary>
     Sub SetField(ByVal fieldName As String, ByVal value As Object)
     ''' <summary>A new, unsaved ledger to fill in (source: a ledger whose settings it starts from, or Nothing).</summary>
