@@ -221,7 +221,9 @@ Public Class frmPOSDetails
     ''' Nothing when no voucher type has that name.
     ''' </summary>
     Private Function FindVT(ByVal name As String, ByVal salesMethod As Object, ByVal priceLevel As Object, ByVal posMethod As Object) As IVoucherType
-        For Each t As IVoucherType In New VoucherTypeView(True)
+        Dim view As New VoucherTypeView(True)
+        For Each drv As DataRowView In view.DataView
+            Dim t As IVoucherType = view.GetEntity(drv.Row)
             If String.Equals(t.Name, name, StringComparison.OrdinalIgnoreCase) Then
                 t.SalesMethod = salesMethod
                 t.PosMethod = posMethod

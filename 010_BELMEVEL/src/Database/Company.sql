@@ -468,6 +468,27 @@ CREATE TABLE LEDGER (
 )
 GO
 
+-- Service tax categories (013 frmTestLedger's service tax list, ServiceTaxBD).
+CREATE TABLE ServiceTaxCategory (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Name nvarchar(255) NULL
+)
+GO
+
+-- Ledgers' addresses and aliases, removed with their ledger (013 frmTestLedger.DeleteEntry).
+CREATE TABLE LedgerAddressDetail (
+    LedgerAddressDetailID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    LedgerID int NULL
+)
+GO
+
+CREATE TABLE AliasLedger (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    LedgerID int NULL,
+    Name nvarchar(255) NULL
+)
+GO
+
 -- Account heads offered as default ledgers (013 frmDefaultLedgers).
 CREATE TABLE AcHead (
     ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
