@@ -1,5 +1,11 @@
 Public Class DlgProgressNew
     Inherits DevExpress.XtraEditors.XtraForm
+
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
     ''' <summary>
     ''' Position never passes Maximum. Calls after that leave the bar full.
     ''' </summary>

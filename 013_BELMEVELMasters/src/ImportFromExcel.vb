@@ -374,6 +374,36 @@ Public Class ImportFromExcel
     End Function
 
 #End Region
+#Region "Lists"
+
+    ''' <summary>The lists the import screen can read; the screen dispatches on these names.</summary>
+    Public Sub PopulateEntities(ByVal cmb As DevExpress.XtraEditors.ComboBoxEdit)
+        cmb.Properties.Items.AddRange(New Object() {"Stock Item Master", "Stock Group Master", "Ledger Master", _
+            "Ledger Opening", "Sub Ledger Master", "Third Ledger Master", "Cost Center Master"})
+    End Sub
+
+    ''' <summary>
+    ''' Imports a list of names (column 1, from row 2) into the master the list names; False when
+    ''' the list has no such import or the sheet holds no names.
+    ''' </summary>
+    Public Function PopulateImportDataTable(ByVal sheet As IWorksheet, ByVal entity As String) As Boolean
+        If sheet Is Nothing Then
+            Throw New ArgumentNullException
+        End If
+        If entity <> "Stock Group Master" Then Return False
+        Dim RowCounter As Integer = 2
+        Dim iLast As Integer = sheet.Rows.Length - 1
+        While RowCounter <= sheet.Rows.Length AndAlso sheet.Rows(RowCounter - 1).Range(1, 1).ExtendedValue IsNot Nothing
+            RaiseEvent UpdateProgress(CInt(100 / iLast))
+            Dim drStkGrp As DataRow = FetchStockGroupRow(CStr(sheet.Rows(RowCounter - 1).Range(1, 1).ExtendedValue))
+            drStkGrp("Active") = True
+            Update(drStkGrp)
+            RowCounter = RowCounter + 1
+        End While
+        Return RowCounter > 2
+    End Function
+
+#End Region
 #Region "Data helpers"
     Private ReadOnly db As New DBMisc
     Private ReadOnly Tables As New DataSet

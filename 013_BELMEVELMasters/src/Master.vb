@@ -1542,6 +1542,49 @@ End Class
 Public Class ExportToExcel
 
     ''' <summary>
+    ''' The file the current list was last exported to; empty until the user picks one.
+    ''' </summary>
+    Public strLoadPath As String = ""
+
+    ''' <summary>The lists whose templates can be exported.</summary>
+    Public Sub PopulateEntities(ByVal cmb As DevExpress.XtraEditors.ComboBoxEdit)
+        cmb.Properties.Items.Add("Ledger Master")
+        cmb.Properties.Items.Add("Stock Item Master")
+    End Sub
+
+    ''' <summary>Forgets the stored file, so the next export of another list asks for one.</summary>
+    Public Sub ResetPath()
+        strLoadPath = ""
+    End Sub
+
+    Public Sub ExportToExcel(ByVal cmb As DevExpress.XtraEditors.ComboBoxEdit, ByVal txtPath As Control)
+        ExportToExcel(cmb, txtPath.Text)
+    End Sub
+
+    ''' <summary>
+    ''' Writes the selected list's template to path; an empty path asks for the file first (and
+    ''' keeps it in strLoadPath).
+    ''' </summary>
+    Public Sub ExportToExcel(ByVal cmb As DevExpress.XtraEditors.ComboBoxEdit, ByVal path As String)
+        If cmb.Text <> "Ledger Master" AndAlso cmb.Text <> "Stock Item Master" Then
+            MessageBox.Show("Select a list to Export.", "Inventory", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Return
+        End If
+        If String.IsNullOrEmpty(path) Then
+            Using dlgSave As New SaveFileDialog
+                dlgSave.Filter = "Excel Files (*.xls)|*.xls"
+                dlgSave.Title = cmb.Text
+                dlgSave.FileName = cmb.Text.Replace(" Master", "").Replace(" ", "") & "Template.xls"
+                If dlgSave.ShowDialog() <> DialogResult.OK Then Return
+                path = dlgSave.FileName
+            End Using
+            strLoadPath = path
+        End If
+        If cmb.Text = "Ledger Master" Then CreateLedgerTemplate(path) Else CreateStockItemTemplate(path)
+        MessageBox.Show("Export Completed!", "Inventory", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    ''' <summary>
     ''' Writes the ledger template to the given path: one column holding the name of every
     ''' ledger.
     ''' </summary>

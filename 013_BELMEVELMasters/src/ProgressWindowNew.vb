@@ -18,13 +18,13 @@ Friend Class ProgressWindowNew
     End Sub
 
     Public Shared Sub MoveProgressBar(ByVal Title As String, ByVal ct As CTimer)
-        If MySplashForm.prgStatus.Value1 = MySplashForm.prgStatus.Maximum Then MySplashForm.prgStatus.Value1 = 0 Else MySplashForm.prgStatus.PerformStep()
+        If MySplashForm.pbc1.Position = MySplashForm.pbc1.Properties.Maximum Then MySplashForm.pbc1.Position = 0 Else MySplashForm.pbc1.PerformStep()
         MySplashForm.lblMsg.Text = Title
         MySplashForm.lblElapsed.Text = ct.TimeElapsed
 
     End Sub
     Public Shared Sub MoveProgressBar(ByVal Title As String)
-        If MySplashForm.prgStatus.Value1 = MySplashForm.prgStatus.Maximum Then MySplashForm.prgStatus.Value1 = 0 Else MySplashForm.prgStatus.PerformStep()
+        If MySplashForm.pbc1.Position = MySplashForm.pbc1.Properties.Maximum Then MySplashForm.pbc1.Position = 0 Else MySplashForm.pbc1.PerformStep()
         MySplashForm.lblMsg.Text = Title
     End Sub
 

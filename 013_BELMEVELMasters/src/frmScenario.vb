@@ -102,6 +102,12 @@ Partial Friend Class frmScenario
 
 	End Sub
 
+	''' <summary>The open company's features (Nothing with no company open).</summary>
+	Private Function getFeatures() As IFeaturesType
+		If Singleton.BELMEVELInstance Is Nothing OrElse Singleton.BELMEVELInstance.Company Is Nothing Then Return Nothing
+		Return Singleton.BELMEVELInstance.Company.Features
+	End Function
+
 	'handles the index change event of the UnderView combo
 	Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
 		If Not cmbUnderView.Text = "" Then

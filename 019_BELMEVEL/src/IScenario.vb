@@ -18,6 +18,10 @@ Public Interface IScenario
 
 #Region "Methods"
     Sub SaveAs(ByVal newName As String)
+    ''' <summary>Saves the header: the name and the Include All, Exclude All and Scenario Tracking checks.</summary>
+    Overloads Sub Save(ByVal newName As String, ByVal includeAll As Boolean, ByVal excludeAll As Boolean, ByVal tracking As Boolean)
+    ''' <summary>Saves a copy of scenario sourceID under newName as a new record.</summary>
+    Overloads Sub Save(ByVal newName As String, ByVal sourceID As Integer)
 #End Region
 
 #Region "Create AliasRows"

@@ -570,7 +570,10 @@ GO
 -- Scenarios and the primary voucher types they include or exclude (013 frmScenario).
 CREATE TABLE tblScenario (
     PkScenarioID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    Name nvarchar(255) NULL
+    Name nvarchar(255) NULL,
+    IncludeAll bit NOT NULL DEFAULT 0,
+    ExcludeAll bit NOT NULL DEFAULT 0,
+    Tracking bit NOT NULL DEFAULT 0
 )
 GO
 CREATE TABLE tblPrimaryVoucherType (

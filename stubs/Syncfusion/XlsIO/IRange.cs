@@ -6,6 +6,12 @@ namespace Syncfusion.XlsIO
     {
         IRange this[string address] { get; }
 
+        /// <summary>The cell at row and column (from 1) of the sheet.</summary>
+        IRange this[int row, int column] { get; }
+
+        /// <summary>The first cell's value as text.</summary>
+        string Value { get; set; }
+
         string Text { get; set; }
 
         /// <summary>The first cell's value: its text, or null when the cell is empty.</summary>

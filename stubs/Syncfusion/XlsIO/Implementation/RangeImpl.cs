@@ -32,6 +32,17 @@ namespace Syncfusion.XlsIO.Implementation
             }
         }
 
+        public IRange this[int row, int column]
+        {
+            get { return new RangeImpl(sheet, row, column, row, column); }
+        }
+
+        public string Value
+        {
+            get { return Text; }
+            set { Text = value; }
+        }
+
         public string Text
         {
             get { return sheet.Cell(row1, col1).Text; }
