@@ -16,5 +16,18 @@ Namespace Global.BELMEVEL.UI
         Public Property XDisplayMessage() As Boolean
         Public Property XIgnoreInvisibleColumns() As Boolean
         Public Property XMandatoryField() As String
+
+        ''' <summary>The drop-down list; its focused row is the selected one.</summary>
+        Public ReadOnly Property View() As Landevel.UI.XpLookUpView
+            Get
+                Return LookUpView
+            End Get
+        End Property
+
+        ''' <summary>The text row rowHandle of the list shows ("" for no row).</summary>
+        Public Function GetDescription(ByVal rowHandle As Integer) As String
+            If rowHandle < 0 OrElse rowHandle >= Items.Count Then Return ""
+            Return GetItemText(Items(rowHandle))
+        End Function
     End Class
 End Namespace

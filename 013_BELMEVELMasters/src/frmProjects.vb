@@ -118,6 +118,27 @@ Partial Public Class frmProjects
             Return False
         End Try
     End Function
+    ''' <summary>
+    ''' Copies the screen's values into the project, each only where it differs, so the project
+    ''' counts as changed only when the user changed something.
+    ''' </summary>
+    Private Sub UpdateData()
+        If prj Is Nothing Then Return
+        If prj.Name <> txtName.Text Then prj.Name = txtName.Text
+        If prj.Description <> txtDescription.Text Then prj.Description = txtDescription.Text
+        If prj.UnderId <> Utils.iMyReal(cmbUnder.EditValue) Then prj.UnderId = Utils.iMyReal(cmbUnder.EditValue)
+        If prj.StatusId <> Utils.iMyReal(cmbStatus.EditValue) Then prj.StatusId = Utils.iMyReal(cmbStatus.EditValue)
+        If prj.EstimatedStartDate <> dtStartDate.Value Then prj.EstimatedStartDate = dtStartDate.Value
+        If prj.EstimatedCompletionDate <> dtProjectedDate.Value Then prj.EstimatedCompletionDate = dtProjectedDate.Value
+        If prj.EstimatedEndDate <> dtEndDate.Value Then prj.EstimatedEndDate = dtEndDate.Value
+    End Sub
+
+    ''' <summary>After a save: records the saved project's key and refills the parent list.</summary>
+    Private Sub DoPostSaveWork()
+        LastSavedRecordID = prj.PrimaryKey
+        FillParentProjects()
+    End Sub
+
     Private Function InternalSaveAs(ByVal newName As String) As Boolean
 
 

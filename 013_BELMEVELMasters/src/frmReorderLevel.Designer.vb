@@ -16,6 +16,7 @@ Partial Class frmReorderLevel
     Friend WithEvents lbl_NameOfItem As System.Windows.Forms.Label
     Friend WithEvents lblItemCount As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents btnDeleteGrid As System.Windows.Forms.Button
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.Panel1 = New System.Windows.Forms.Panel
         Me.lblItemCount = New System.Windows.Forms.Label
@@ -23,6 +24,7 @@ Partial Class frmReorderLevel
         Me.lbl_UnderGroup = New System.Windows.Forms.Label
         Me.lbl_AccountPeriod = New System.Windows.Forms.Label
         Me.grd = New GridExtensions.DataEntryGrid
+        Me.btnDeleteGrid = New System.Windows.Forms.Button
         Me.Panel1.SuspendLayout()
         CType(Me.grd, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -30,6 +32,7 @@ Partial Class frmReorderLevel
         'Panel1
         '
         Me.Panel1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Panel1.Controls.Add(Me.btnDeleteGrid)
         Me.Panel1.Controls.Add(Me.lblItemCount)
         Me.Panel1.Controls.Add(Me.lbl_NameOfItem)
         Me.Panel1.Controls.Add(Me.lbl_UnderGroup)
@@ -38,6 +41,15 @@ Partial Class frmReorderLevel
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(774, 24)
         Me.Panel1.TabIndex = 2
+        '
+        'btnDeleteGrid
+        '
+        Me.btnDeleteGrid.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnDeleteGrid.Location = New System.Drawing.Point(695, 0)
+        Me.btnDeleteGrid.Name = "btnDeleteGrid"
+        Me.btnDeleteGrid.Size = New System.Drawing.Size(75, 20)
+        Me.btnDeleteGrid.TabIndex = 3
+        Me.btnDeleteGrid.Text = "&Delete"
         '
         'lblItemCount
         '

@@ -418,6 +418,50 @@ Partial Public Class frmReorderLevel
     End Function
 
 #Region "New Implementation"
+    ''' <summary>Lays out the grid's columns and fills the group selector.</summary>
+    Private Sub CreateDataEntry()
+        GridLoad()
+        FillcmbUnderView()
+    End Sub
+
+    ''' <summary>
+    ''' Adds the screen's common tasks (the tags CommonTasksItemClicked acts on). Each added task
+    ''' raises InsertCommonTasks again, which comes back here while the tasks are being added.
+    ''' </summary>
+    Private Sub AddTaskItems()
+        If bAddingTasks Then Return
+        bAddingTasks = True
+        Try
+            AddToCommonTasks("&Create", "Create", "&Create")
+            AddToCommonTasks("&Save", "Save", "&Save")
+            AddToCommonTasks("Save &As", "SaveAs", "Save &As")
+            AddToCommonTasks("&Cancel", "CancelEntry", "&Cancel")
+            AddToCommonTasks("&Delete", "Delete", "&Delete")
+            AddToCommonTasks("Print Pre&view", "PrintPreview", "Print Pre&view")
+            AddToCommonTasks("&Print", "Print", "&Print")
+        Finally
+            bAddingTasks = False
+        End Try
+    End Sub
+    Private bAddingTasks As Boolean
+
+    ''' <summary>The Period column lists the periods (displayMember shown, valueMember kept).</summary>
+    Private Sub GetPeriodID(ByVal displayMember As String, ByVal valueMember As String)
+        grd.FillColumnListFromDataTable(ECOL.Period, m_db.GetDataTableSQL("SELECT * FROM [Period]"), displayMember, valueMember)
+    End Sub
+
+    ''' <summary>The Priority column lists the priorities (Priority shown, RangeID kept).</summary>
+    Private Sub GetPriorityID()
+        grd.FillColumnListFromDataTable(ECOL.Priority, m_db.GetDataTableSQL("SELECT * FROM [Priority_Type]"), "Priority", "RangeID")
+    End Sub
+
+    ''' <summary>The grid's delete button deletes the entry, as the Delete task does.</summary>
+    Private Sub btnDeleteGrid_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDeleteGrid.Click
+        DeleteEntry()
+    End Sub
+
+    Private ReadOnly m_db As New DBMisc
+
     ''' <summary>
     ''' Without this permission the whole form is made read-only.
     ''' </summary>

@@ -39,6 +39,8 @@ Public Interface IProject
     Property UnderId() As Integer
     ReadOnly Property HasChanges() As Boolean
     Function IsValidData() As Boolean
+    ''' <summary>Deletes the project; False when it cannot be deleted (it is still in use).</summary>
+    Shadows Function Delete() As Boolean
     ''' <summary>The window ID of the project screen, for the event manager.</summary>
     ReadOnly Property PrimeWindowID() As String
 End Interface

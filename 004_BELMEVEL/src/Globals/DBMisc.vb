@@ -40,6 +40,14 @@ Public Class DBMisc
         End Using
     End Function
 
+    ''' <summary>
+    ''' The rows of the query kept in sqlFile, a file of the program's SQL library (its path taken
+    ''' from the program's folder), with values as its parameters.
+    ''' </summary>
+    Public Function GetData(ByVal sqlFile As String, ByVal ParamArray values() As Object) As DataTable
+        Return GetDataTableSQL(IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, sqlFile)), values)
+    End Function
+
     Public Function ExecSQLQuery(ByVal sql As String, ByVal ParamArray values() As Object) As Integer
         Using cn As New SqlClient.SqlConnection(SqlClientConnectionString(GetDatabase()))
             cn.Open()

@@ -567,6 +567,28 @@ GO
 CREATE TABLE Machine (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, mdl_code nvarchar(50) NULL)
 GO
 
+-- Projects and the statuses a project can have (013 frmProjects, frmProjectStatus).
+CREATE TABLE Project (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Name nvarchar(255) NULL,
+    Description nvarchar(255) NULL,
+    UnderID int NOT NULL DEFAULT 0,
+    StatusID int NOT NULL DEFAULT 0,
+    StartDate datetime NULL,
+    ProjectedDate datetime NULL,
+    EndDate datetime NULL,
+    EstimatedStartDate datetime NULL,
+    EstimatedCompletionDate datetime NULL,
+    EstimatedEndDate datetime NULL
+)
+GO
+CREATE TABLE ProjectStatus (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Status nvarchar(100) NULL,
+    Description nvarchar(255) NULL
+)
+GO
+
 -- Scenarios and the primary voucher types they include or exclude (013 frmScenario).
 CREATE TABLE tblScenario (
     PkScenarioID int IDENTITY(1,1) NOT NULL PRIMARY KEY,

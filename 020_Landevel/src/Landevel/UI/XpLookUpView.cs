@@ -14,5 +14,8 @@ namespace Landevel.UI
         }
 
         public ListControl Grid { get; private set; }
+
+        /// <summary>The row the list has focused: the selected one (-1 with none).</summary>
+        public int FocusedRowHandle { get { return Grid.SelectedIndex; } }
     }
 }

@@ -25,6 +25,8 @@ namespace DevExpress.XtraEditors.Repository
         public bool ImmediatePopup { get; set; }
         public bool AutoExpandAllNodes { get; set; }
         public int SortColumnIndex { get; set; }
+        /// <summary>The view the drop-down shows its rows in (stored).</summary>
+        public object View { get; set; }
 
         /// <summary>The value of field fieldName in row rowIndex of the data source.</summary>
         public object GetDataSourceValue(string fieldName, int rowIndex)
