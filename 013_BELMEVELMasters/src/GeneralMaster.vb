@@ -10,6 +10,11 @@ Imports BELMEVELMasterIAPI
 Public Module GeneralMaster
     Private LastOpenedID As Integer
 
+    ''' <summary>A company setting by name (its default when the company has none).</summary>
+    Public Function GetConfigValue(ByVal name As String) As String
+        Return gCompanyStringSettings.GetSetting(name)
+    End Function
+
 #Region "Voucher Form Master Function"
 
 #Region "DestroyWindow"

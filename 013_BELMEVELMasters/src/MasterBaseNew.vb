@@ -76,6 +76,8 @@ Public Class MasterBaseNew
     Public Property ShowProgress() As Boolean
     Public Property ShowSplash() As Boolean
     Public Property ShowSearchPanel() As Boolean
+    ''' <summary>Whether the screen shows its common tasks tray.</summary>
+    Public Property ShowCommonTasksTray() As Boolean
     Public Property State() As MasterBaseState
     Public Property WindowID() As String
 #Region "Toolbar enum and functions"

@@ -30,6 +30,9 @@ Public Class frmMRPList
     ''' </summary>
     Private dtMRP As DataTable
     Private ciCurrency As Globalization.CultureInfo
+    Private objMRPItem As BizLogic.MRPItem
+    Private objItem As BizLogic.Item
+    Private objGen As New clsGeneral
     Private Sub CreateMRPDataTable()
         dtMRP = New DataTable
         With dtMRP
@@ -142,6 +145,16 @@ Public Class frmMRPList
     Private Sub frmMRPList_InsertCommonTasks(ByVal sender As Object)
         AddFeaturesToContextMenu()
     End Sub
+    ''' <summary>The grid's context menu offers the list's tasks, as the common tasks do.</summary>
+    Private Sub AddFeaturesToContextMenu()
+        mnuPopUp.MenuItems.Clear()
+        For Each task As String() In New String()() {New String() {"&New", "New"}, New String() {"&Edit", "Edit"}, New String() {"&Delete", "Delete"}, _
+                New String() {"&Print Preview", "PrintPreview"}, New String() {"&Print", "Print"}, New String() {"&Refresh", "Refresh"}, New String() {"&Cancel", "Cancel"}}
+            Dim tag As String = task(1)
+            mnuPopUp.MenuItems.Add(task(0), Sub(s, e) frmMRPList_CommonTasksItemClicked(tag))
+        Next
+    End Sub
+
     Private Sub InitData()
         Cursor = Cursors.WaitCursor
         Try

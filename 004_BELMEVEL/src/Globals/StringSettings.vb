@@ -23,6 +23,7 @@ Public Class StringSettings
     Public Const CommissionarateName As String = "CommissionarateName"
     Public Const CommissionarateCode As String = "CommissionarateCode"
     Public Const ValuationMethod As String = "ValuationMethod"
+    Public Const PriceDecimalDigits As String = "PriceDecimalDigits"
 
     Private mValues As Dictionary(Of String, String)
 
@@ -34,6 +35,8 @@ Public Class StringSettings
                 Return "Godowns"
             Case ApplyServiceTax
                 Return "0"
+            Case PriceDecimalDigits
+                Return "2"
             Case Else
                 Return ""
         End Select

@@ -567,6 +567,14 @@ GO
 CREATE TABLE Machine (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, mdl_code nvarchar(50) NULL)
 GO
 
+-- The MRP (maximum retail price) of stock items, one per item (013 frmMRPList).
+CREATE TABLE MRP (
+    MRPId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    ItemId int NOT NULL UNIQUE,
+    MRP decimal(18,4) NOT NULL DEFAULT 0
+)
+GO
+
 -- Projects and the statuses a project can have (013 frmProjects, frmProjectStatus).
 CREATE TABLE Project (
     ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
