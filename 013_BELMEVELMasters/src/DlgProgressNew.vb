@@ -49,7 +49,7 @@ Public Class DlgProgressNew
     ''' <summary>
     ''' Steps by the same rule as MoveProgressBar, one per tick, capped at Maximum.
     ''' </summary>
-    Public Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         If pbc1.Position < pbc1.Properties.Maximum Then
             pbc1.Position = pbc1.Position + 1
         End If

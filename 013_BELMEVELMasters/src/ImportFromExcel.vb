@@ -379,7 +379,7 @@ Public Class ImportFromExcel
     ''' <summary>The lists the import screen can read; the screen dispatches on these names.</summary>
     Public Sub PopulateEntities(ByVal cmb As DevExpress.XtraEditors.ComboBoxEdit)
         cmb.Properties.Items.AddRange(New Object() {"Stock Item Master", "Stock Group Master", "Ledger Master", _
-            "Ledger Opening", "Sub Ledger Master", "Third Ledger Master", "Cost Center Master"})
+            "Ledger Opening", "Sub Ledger Master", "Third Ledger Master"})
     End Sub
 
     ''' <summary>
@@ -395,8 +395,9 @@ Public Class ImportFromExcel
         Dim iLast As Integer = sheet.Rows.Length - 1
         While RowCounter <= sheet.Rows.Length AndAlso sheet.Rows(RowCounter - 1).Range(1, 1).ExtendedValue IsNot Nothing
             RaiseEvent UpdateProgress(CInt(100 / iLast))
-            Dim drStkGrp As DataRow = FetchStockGroupRow(CStr(sheet.Rows(RowCounter - 1).Range(1, 1).ExtendedValue))
-            drStkGrp("Active") = True
+            ' A name the company does not have yet becomes a top-level stock group (ParentID 0).
+            Dim drStkGrp As DataRow = FetchRow("StockGroup", "Name", CStr(sheet.Rows(RowCounter - 1).Range(1, 1).ExtendedValue))
+            If drStkGrp.RowState = DataRowState.Detached Then drStkGrp("ParentID") = 0
             Update(drStkGrp)
             RowCounter = RowCounter + 1
         End While

@@ -1615,6 +1615,7 @@ Public Class ExportToExcel
     Private Function GetStockItemDataTable() As DataTable
         Dim SqlStmt As New Text.StringBuilder
         Try
+            SqlStmt.Append("select Name as '" & Common.UserSQLConstants.NAME & "' from tblStockItem ")
             Return CompanyConnect.getDataTable(SqlStmt.ToString)
         Catch ex As Exception
             Throw
