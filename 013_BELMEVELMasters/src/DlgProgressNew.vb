@@ -1,5 +1,11 @@
 Public Class DlgProgressNew
     Inherits DevExpress.XtraEditors.XtraForm
+
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
     ''' <summary>
     ''' Position never passes Maximum. Calls after that leave the bar full.
     ''' </summary>
@@ -43,7 +49,7 @@ Public Class DlgProgressNew
     ''' <summary>
     ''' Steps by the same rule as MoveProgressBar, one per tick, capped at Maximum.
     ''' </summary>
-    Public Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         If pbc1.Position < pbc1.Properties.Maximum Then
             pbc1.Position = pbc1.Position + 1
         End If

@@ -636,10 +636,43 @@ CREATE TABLE [Sequence] (
 )
 GO
 
+-- The MRP (maximum retail price) of stock items, one per item (013 frmMRPList).
+CREATE TABLE MRP (
+    MRPId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    ItemId int NOT NULL UNIQUE,
+    MRP decimal(18,4) NOT NULL DEFAULT 0
+)
+GO
+
+-- Projects and the statuses a project can have (013 frmProjects, frmProjectStatus).
+CREATE TABLE Project (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Name nvarchar(255) NULL,
+    Description nvarchar(255) NULL,
+    UnderID int NOT NULL DEFAULT 0,
+    StatusID int NOT NULL DEFAULT 0,
+    StartDate datetime NULL,
+    ProjectedDate datetime NULL,
+    EndDate datetime NULL,
+    EstimatedStartDate datetime NULL,
+    EstimatedCompletionDate datetime NULL,
+    EstimatedEndDate datetime NULL
+)
+GO
+CREATE TABLE ProjectStatus (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Status nvarchar(100) NULL,
+    Description nvarchar(255) NULL
+)
+GO
+
 -- Scenarios and the primary voucher types they include or exclude (013 frmScenario).
 CREATE TABLE tblScenario (
     PkScenarioID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    Name nvarchar(255) NULL
+    Name nvarchar(255) NULL,
+    IncludeAll bit NOT NULL DEFAULT 0,
+    ExcludeAll bit NOT NULL DEFAULT 0,
+    Tracking bit NOT NULL DEFAULT 0
 )
 GO
 CREATE TABLE tblPrimaryVoucherType (
