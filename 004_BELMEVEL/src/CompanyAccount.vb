@@ -234,8 +234,8 @@ Partial Public Class CompanyAccount
 
     Public Property FBTDetails() As IFBTDetails Implements ICompanyAccount.FBTDetails
         Get
-            Dim oFBTDetails As FBTDetails
-
+            Dim oFBTDetails As New FBTDetails
+            oFBTDetails.Load()
             Return oFBTDetails
         End Get
         Set(ByVal value As IFBTDetails)

@@ -1,6 +1,6 @@
 ''' <summary>
-''' Plain in-memory holder. Each name and its ID are stored separately, so setting one never updates
-''' the other.
+''' The company's FBT assessee details, kept as a single row in AdditionalInfoFBT. Each name and
+''' its ID are stored separately, so setting one never updates the other.
 ''' </summary>
 Public Class FBTDetails
     Implements IFBTDetails
@@ -65,17 +65,38 @@ Public Class FBTDetails
     Public Property PanIncomeTaxNumber() As String Implements IFBTDetails.PanIncomeTaxNumber
 
     ''' <summary>
-    ''' Load, Reset and Save have empty bodies, so calling them leaves every property as it is.
+    ''' Reads the first row of AdditionalInfoFBT; with no row the fields keep their values.
     ''' </summary>
     Public Sub Load() Implements IFBTDetails.Load
-
+        Dim dr As System.Data.SqlClient.SqlDataReader = New DataAccess().GetDataReader("SELECT * FROM AdditionalInfoFBT")
+        If dr.Read() Then
+            mAssesseeType = CheckNullString(dr("AssesseeType"))
+            mAssesseeTypeID = CInt(CheckNullDecimal(dr("AssesseeTypeID")))
+            mAssesseeCategory = CheckNullString(dr("AssesseeCategory"))
+            mAssesseeCategoryID = CInt(CheckNullDecimal(dr("AssesseeCategoryID")))
+            mIsPurchaseApplicable = CheckNullDecimal(dr("IsSurchargeApplicable")) <> 0
+            PanIncomeTaxNumber = CheckNullString(dr("PAN"))
+        End If
+        dr.Close()
     End Sub
 
     Public Sub Reset() Implements IFBTDetails.Reset
-
+        mAssesseeType = String.Empty
+        mAssesseeTypeID = 0
+        mAssesseeCategory = String.Empty
+        mAssesseeCategoryID = 0
+        mIsPurchaseApplicable = False
+        PanIncomeTaxNumber = String.Empty
     End Sub
 
     Public Sub Save() Implements IFBTDetails.Save
-
+        Dim da As New DataAccess
+        da.AddParam("@AssesseeType", mAssesseeType)
+        da.AddParam("@AssesseeTypeID", mAssesseeTypeID)
+        da.AddParam("@AssesseeCategory", mAssesseeCategory)
+        da.AddParam("@AssesseeCategoryID", mAssesseeCategoryID)
+        da.AddParam("@IsSurchargeApplicable", mIsPurchaseApplicable)
+        da.AddParam("@PAN", PanIncomeTaxNumber)
+        da.RunProc("usp_ModifyAdditionalInfoFBT")
     End Sub
 End Class

@@ -240,6 +240,7 @@ Friend Class WindowFactory
     End Sub
 
     Friend Shared Function ShowSecutiryProfiles() As Boolean
+        Return CanOpen(WID.Others.SecurityProfiles)
     End Function
 
     ''' <summary>
@@ -276,13 +277,30 @@ Friend Class WindowFactory
     End Sub
 
     Friend Shared Sub ShowFeatures(Optional ByVal TabIndex As Integer = 0)
+        If Not CanOpen(WID.Others.Features) Then Exit Sub
     End Sub
 
     Friend Shared Sub ShowConfigure(Optional ByVal TabIndex As Integer = 0)
+        If Not CanOpen(WID.Others.Configuration) Then Exit Sub
     End Sub
 
+    ''' <summary>Tells the user that their rights do not let them use the option.</summary>
     Friend Shared Sub AccessDenied()
+        Using dlg As New UI.DlgAccessDenied
+            dlg.ShowDialog()
+        End Using
     End Sub
+
+    ''' <summary>
+    ''' True when the open company's security lets the user display the window with that ID;
+    ''' otherwise the access-denied dialog says so. Without a company everything is allowed.
+    ''' </summary>
+    Private Shared Function CanOpen(ByVal windowID As String) As Boolean
+        Dim company As ICompanyAccount = If(BELMEVELInstance Is Nothing, Nothing, BELMEVELInstance.Company)
+        If company Is Nothing OrElse company.GetSecurity(windowID).AllowDisplay Then Return True
+        AccessDenied()
+        Return False
+    End Function
 
 End Class
 

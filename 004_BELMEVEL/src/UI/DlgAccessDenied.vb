@@ -11,5 +11,9 @@ Public Class DlgAccessDenied
         MessageBox.Show(sMsg, "Access Denied")
     End Sub
 
+    Private Sub ButtonOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOK.Click
+        Me.Close()
+    End Sub
+
 End Class
 End Namespace

@@ -329,6 +329,28 @@ BEGIN
 END
 GO
 
+-- 004 FBTDetails: the FBT assessee details, one row.
+CREATE TABLE AdditionalInfoFBT (
+    AssesseeType nvarchar(100) NULL,
+    AssesseeTypeID int NULL,
+    AssesseeCategory nvarchar(100) NULL,
+    AssesseeCategoryID int NULL,
+    IsSurchargeApplicable bit NULL,
+    PAN nvarchar(50) NULL
+)
+GO
+
+CREATE PROCEDURE usp_ModifyAdditionalInfoFBT
+    @AssesseeType nvarchar(100), @AssesseeTypeID int, @AssesseeCategory nvarchar(100),
+    @AssesseeCategoryID int, @IsSurchargeApplicable bit, @PAN nvarchar(50)
+AS
+BEGIN
+    DELETE FROM AdditionalInfoFBT
+    INSERT INTO AdditionalInfoFBT (AssesseeType, AssesseeTypeID, AssesseeCategory, AssesseeCategoryID, IsSurchargeApplicable, PAN)
+    VALUES (@AssesseeType, @AssesseeTypeID, @AssesseeCategory, @AssesseeCategoryID, @IsSurchargeApplicable, @PAN)
+END
+GO
+
 -- ServiceTaxDetails.Load runs this with its current values and reads no result.
 CREATE PROCEDURE usp_AdditionalInfo
     @RegistrationNo nvarchar(50), @RegistrationDate datetime, @AssessableCode nvarchar(50),
