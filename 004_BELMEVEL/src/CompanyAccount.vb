@@ -113,10 +113,10 @@ Partial Public Class CompanyAccount
     Public Function GetSecurity(ByVal windowID As String) As ISecurityInfo Implements ICompanyAccount.GetSecurity
         Dim securityInfo As ISecurityInfo
 
-        ' On every call, window4 is handed this company's current adConnection before
-        ' SecurityDetail is asked.
+        ' On every call, window4 is handed this company's connection, opened again when it was
+        ' closed, before SecurityDetail is asked.
         window4.anyAllActive_Window(CRA4.enuActiveArea.PC, False)
-        window4.SetConnection = adConnection
+        window4.SetConnection = Connection()
         securityInfo = window4.SecurityDetail(windowID, CRA4.enuActiveArea.PC)
         Return securityInfo
     End Function

@@ -86,7 +86,6 @@ Public Class CompanyLoginTests
         Using companies As New CompanyCollection
             companies.OpenCompany(SqlServerFixture.CompanyDatabase, True, "admin", "secret")
             Dim company = companies.Company
-            company.Connection()
 
             Dim ledger = company.GetSecurity("W_LEDGER")
             Dim locked = company.GetSecurity("W_NONE")
