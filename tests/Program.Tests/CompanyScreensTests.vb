@@ -121,4 +121,24 @@ Public Class CompanyScreensTests
             main.Dispose()
         End Try
     End Sub
+    <Fact>
+    Public Sub ToolsFeaturesOfAWindowTheUserMayNotDisplayShowsAccessDenied()
+        db.Execute("HomeCo", "INSERT INTO gemSecurity (WindowID, WindowText, SecurityLevel) VALUES ('" & BELMEVEL.WID.Others.Features & "', 'Features', 0)")
+        Dim companies As New BELMEVEL.CompanyCollection
+        companies.OpenCompany("HomeCo", True)
+        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            main.Show()
+            Application.DoEvents()
+            Dim ok As Action(Of Form) = Sub(f) CType(Field(f, "ButtonOK"), Button).PerformClick()
+            Assert.Equal("BELMEVEL.UI.DlgAccessDenied", WithDialog(ok, Sub() MenuEntry(main, "&Tools", "&Features").PerformClick()))
+            Assert.Null(WithDialog(ok, Sub() MenuEntry(main, "&Tools", "&Configure").PerformClick()))
+        Finally
+            main.Hide()
+            main.Dispose()
+            Singleton.BELMEVELInstance = Nothing
+            companies.Dispose()
+        End Try
+    End Sub
 End Class
