@@ -23,7 +23,7 @@ Public Class ServiceTaxDetails : Implements IServiceTaxDetails
 
     ''' <summary>
     ''' Every current field value is passed to usp_AdditionalInfo under the same parameter names
-    ''' Save uses.
+    ''' Save uses; the first row it returns gives the fields. With no row they keep their values.
     ''' </summary>
     Public Sub Load() Implements IServiceTaxDetails.Load
         Dim da As New DataAccess
@@ -44,7 +44,25 @@ Public Class ServiceTaxDetails : Implements IServiceTaxDetails
             da.AddParam("@BankCode", Me.BankCode)
             da.AddParam("@BankName", Me.BankName)
             da.AddParam("@BankAddress", Me.BankAddress)
-            da.RunProc("usp_AdditionalInfo")
+            Dim dr As SqlDataReader = da.GetProcReader("usp_AdditionalInfo")
+            If dr.Read() Then
+                mRegistrationNo = CheckNullString(dr("RegistrationNo"))
+                If Not IsDBNull(dr("RegistrationDate")) Then mRegistrationDate = CDate(dr("RegistrationDate"))
+                mAssessableCode = CheckNullString(dr("AssessableCode"))
+                mTypeofOrganisation = CheckNullString(dr("TypeofOrganisation"))
+                mServiceCategoryName = CheckNullString(dr("ServiceCategoryName"))
+                mCreditAdjustment = CheckNullDecimal(dr("CreditAdjustment"))
+                mDivisionCode = CheckNullString(dr("DivisionCode"))
+                mDivisionName = CheckNullString(dr("DivisionName"))
+                mRangeCode = CheckNullString(dr("RangeCode"))
+                mRangeName = CheckNullString(dr("RangeName"))
+                mCommissionarateCode = CheckNullString(dr("CommissionarateCode"))
+                mCommissionarateName = CheckNullString(dr("CommissionarateName"))
+                mBankCode = CheckNullString(dr("BankCode"))
+                mBankName = CheckNullString(dr("BankName"))
+                mBankAddress = CheckNullString(dr("BankAddress"))
+            End If
+            dr.Close()
         Catch ex As SqlException
             ' SQL Server error 208 is an invalid object name; a missing table or procedure is
             ' treated as no data, and any other SQL error is rethrown.

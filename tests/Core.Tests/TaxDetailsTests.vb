@@ -1,5 +1,5 @@
 ''' <summary>
-''' P12 tax settings: the FBT and TCS details saved in a company made from the program's schema
+''' P12 tax settings: the FBT, TCS and service-tax details saved in a company made from the program's schema
 ''' script come back on load.
 ''' </summary>
 <Collection("Database")>
@@ -11,7 +11,7 @@ Public Class TaxDetailsTests
     End Sub
 
     <Fact>
-    Public Sub SavedFbtAndTcsDetailsLoadBack()
+    Public Sub SavedFbtTcsAndServiceTaxDetailsLoadBack()
         db.CreateCompanyDatabase("TaxCo")
         gCompany.Database = "TaxCo"
         Try
@@ -19,14 +19,19 @@ Public Class TaxDetailsTests
             fbt.Save()
             Dim tcs As New TCSDetails With {.TaxAssessmentNumber = "PNEA12345B", .CollectorType = TCSDetails.CollectorTypeOthers, .NameOfPerson = "R. Rao"}
             tcs.Save()
+            Dim st As New ServiceTaxDetails With {.RegistrationNo = "ST/PUN/77", .RegistrationDate = #4/1/2026#, .CreditAdjustment = 125.5D, .BankName = "State Bank"}
+            st.Save()
 
             Dim loaded As New FBTDetails
             loaded.Load()
             Dim tcsLoaded As New TCSDetails
             tcsLoaded.Load()
+            Dim stLoaded As New ServiceTaxDetails
+            stLoaded.Load()
 
             Assert.Equal({"Company", "2", "Others", "3", "True", "AAAPL1234C"}, {loaded.AssesseeType, CStr(loaded.AssesseeTypeID), loaded.AssesseeCategory, CStr(loaded.AssesseeCategoryID), CStr(loaded.IsPurchaseApplicable), loaded.PanIncomeTaxNumber})
             Assert.Equal({"PNEA12345B", "Others", "R. Rao"}, {tcsLoaded.TaxAssessmentNumber, tcsLoaded.CollectorType, tcsLoaded.NameOfPerson})
+            Assert.Equal({"ST/PUN/77", "2026-04-01", "125.50", "State Bank"}, {stLoaded.RegistrationNo, stLoaded.RegistrationDate.ToString("yyyy-MM-dd"), CStr(stLoaded.CreditAdjustment), stLoaded.BankName})
         Finally
             gCompany.Database = SqlServerFixture.CompanyDatabase
         End Try

@@ -39,6 +39,19 @@ Public Class DataAccess
         End Try
     End Function
 
+    ''' <summary>
+    ''' The rows a stored procedure returns; the reader owns its connection like GetDataReader's.
+    ''' </summary>
+    Public Function GetProcReader(ByVal procedureName As String) As SqlClient.SqlDataReader
+        Dim cmd As SqlClient.SqlCommand = NewCommand(procedureName, CommandType.StoredProcedure)
+        Try
+            Return cmd.ExecuteReader(CommandBehavior.CloseConnection)
+        Catch
+            cmd.Connection.Close()
+            Throw
+        End Try
+    End Function
+
     Public Function RunSQL(ByVal sql As String) As Integer
         Using cmd As SqlClient.SqlCommand = NewCommand(sql, CommandType.Text)
             Try

@@ -351,7 +351,7 @@ BEGIN
 END
 GO
 
--- ServiceTaxDetails.Load runs this with its current values and reads no result.
+-- ServiceTaxDetails.Load runs this with its current values and reads the row it returns.
 CREATE PROCEDURE usp_AdditionalInfo
     @RegistrationNo nvarchar(50), @RegistrationDate datetime, @AssessableCode nvarchar(50),
     @TypeofOrganisation nvarchar(100), @ServiceCategoryName nvarchar(100), @CreditAdjustment decimal(18,2),
