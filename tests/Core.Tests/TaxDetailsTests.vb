@@ -1,5 +1,5 @@
 ''' <summary>
-''' P12 tax settings: the FBT, TCS and service-tax details saved in a company made from the program's schema
+''' P12 tax settings: the FBT, TCS, service-tax and TDS details saved in a company made from the program's schema
 ''' script come back on load.
 ''' </summary>
 <Collection("Database")>
@@ -21,6 +21,8 @@ Public Class TaxDetailsTests
             tcs.Save()
             Dim st As New ServiceTaxDetails With {.RegistrationNo = "ST/PUN/77", .RegistrationDate = #4/1/2026#, .CreditAdjustment = 125.5D, .BankName = "State Bank"}
             st.Save()
+            Dim tds As New TDSType With {.AccountNumber = "PNET09876A", .Circle = "Ward 4", .Place = "Pune"}
+            tds.Save("CompanyConfiguration", "TDSDetails")
 
             Dim loaded As New FBTDetails
             loaded.Load()
@@ -28,9 +30,11 @@ Public Class TaxDetailsTests
             tcsLoaded.Load()
             Dim stLoaded As New ServiceTaxDetails
             stLoaded.Load()
+            Dim tdsLoaded As ITDSType = LoadTDSDetails(Nothing)
 
             Assert.Equal({"Company", "2", "Others", "3", "True", "AAAPL1234C"}, {loaded.AssesseeType, CStr(loaded.AssesseeTypeID), loaded.AssesseeCategory, CStr(loaded.AssesseeCategoryID), CStr(loaded.IsPurchaseApplicable), loaded.PanIncomeTaxNumber})
             Assert.Equal({"PNEA12345B", "Others", "R. Rao"}, {tcsLoaded.TaxAssessmentNumber, tcsLoaded.CollectorType, tcsLoaded.NameOfPerson})
+            Assert.Equal({"PNET09876A", "Ward 4", "Pune"}, {tdsLoaded.AccountNumber, tdsLoaded.Circle, tdsLoaded.Place})
             Assert.Equal({"ST/PUN/77", "2026-04-01", "125.50", "State Bank"}, {stLoaded.RegistrationNo, stLoaded.RegistrationDate.ToString("yyyy-MM-dd"), CStr(stLoaded.CreditAdjustment), stLoaded.BankName})
         Finally
             gCompany.Database = SqlServerFixture.CompanyDatabase
