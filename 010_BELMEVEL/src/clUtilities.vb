@@ -277,11 +277,11 @@ Friend Class WindowFactory
     End Sub
 
     Friend Shared Sub ShowFeatures(Optional ByVal TabIndex As Integer = 0)
-        If Not CanOpen(WID.Others.Features) Then Exit Sub
+        CanOpen(WID.Others.Features)
     End Sub
 
     Friend Shared Sub ShowConfigure(Optional ByVal TabIndex As Integer = 0)
-        If Not CanOpen(WID.Others.Configuration) Then Exit Sub
+        CanOpen(WID.Others.Configuration)
     End Sub
 
     ''' <summary>Tells the user that their rights do not let them use the option.</summary>
