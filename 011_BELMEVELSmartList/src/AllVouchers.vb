@@ -7,8 +7,12 @@ Imports BELMEVEL.Reports
 Public Class AllVouchers
   Inherits BaseSmartListItem
 
+  Public Sub New()
+    MyBase.New("Z00010")
+  End Sub
+
   Public Overrides Function Name() As String
-      Return Nothing
+      Return ReportFactory.GetAddInAttribute(Me.GetType).SmartList.Title
   End Function
 
   ''' <summary>
@@ -31,7 +35,7 @@ Public Class AllVouchers
   End Function
 
   Public Overrides Function UniqueIdentifier() As String
-      Return Nothing
+      Return ReportFactory.GetAddInAttribute(Me.GetType).SmartList.ID
   End Function
 
   ''' <summary>

@@ -37,8 +37,11 @@ Public MustInherit Class BaseSmartListItem
     Public Sub New()
     End Sub
 
+    ''' <summary>
+    ''' A list whose rows come from the list query of that window ID (GridDataProvider).
+    ''' </summary>
     Public Sub New(ByVal queryID As String)
-
+        qid = queryID
     End Sub
 
     Overridable Property VisibleColumns() As System.Collections.Generic.List(Of String) Implements Reports.Report.VisibleColumns
@@ -49,14 +52,20 @@ Public MustInherit Class BaseSmartListItem
         End Set
     End Property
 
+    ''' <summary>
+    ''' The rows of the list's query from the company database; Nothing for a list without one.
+    ''' </summary>
     Overridable ReadOnly Property DataSet() As System.Data.DataSet Implements Reports.Report.DataSet
         Get
-            Return Nothing
+            sSQL = GetViewQuery()
+            If sSQL Is Nothing Then Return Nothing
+            Return SqlHelper.ExecuteDataset(Utility.GetConnectionString(), CommandType.Text, sSQL)
         End Get
     End Property
 
     Protected Function GetViewQuery() As String
-        Return Nothing
+        If qid Is Nothing Then Return Nothing
+        Return New GridDataProvider().getData(qid)
     End Function
 
     Public Overridable Function Section() As String Implements Reports.Report.Section

@@ -8,8 +8,12 @@ Imports BELMEVEL.Reports
 Public Class CommissionItemWise
     Inherits BaseSmartListItem
 
+    Public Sub New()
+        MyBase.New("Z00032")
+    End Sub
+
     Public Overrides Function Name() As String
-        Return Nothing
+        Return ReportFactory.GetAddInAttribute(Me.GetType).SmartList.Title
     End Function
 
     Protected Function getSortedColumns() As System.Collections.Generic.List(Of Reports.SortInfo)
@@ -31,7 +35,7 @@ Public Class CommissionItemWise
     End Function
 
     Public Overrides Function UniqueIdentifier() As String
-        Return Nothing
+        Return ReportFactory.GetAddInAttribute(Me.GetType).SmartList.ID
     End Function
 
     ''' <summary>

@@ -7,9 +7,10 @@ Imports BELMEVEL.Reports
 Public Class CompoundUnits
     Inherits BaseSmartListItem
     Public Sub New()
+        MyBase.New("Z00060")
     End Sub
     Public Overrides Function Name() As String
-        Return Nothing
+        Return ReportFactory.GetAddInAttribute(Me.GetType).SmartList.Title
     End Function
     Protected Function getSortedColumns() As System.Collections.Generic.List(Of Reports.SortInfo)
         Return Nothing
@@ -25,6 +26,6 @@ Public Class CompoundUnits
         End Get
     End Property
     Public Overrides Function UniqueIdentifier() As String
-        Return Nothing
+        Return ReportFactory.GetAddInAttribute(Me.GetType).SmartList.ID
     End Function
 End Class

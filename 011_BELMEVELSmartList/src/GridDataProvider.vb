@@ -434,6 +434,8 @@ Public Class GridDataProvider
                 sSQL = getSalesTransactions(sSQL)
             Case "Z00031"
                 sSQL = getCommissionSalesTransactionSQL(sSQL)
+            Case "Z00032"
+                sSQL = getCommissionItemWiseSQL(sSQL)
             Case "Z00040"
                 sSQL = getBudgetSQL(sSQL)
             Case "Z00060"

@@ -6,9 +6,10 @@ Imports BELMEVEL.Reports
 Public Class Group
     Inherits BaseSmartListItem
     Public Sub New()
+        MyBase.New("Z00130")
     End Sub
     Public Overrides Function Name() As String
-        Return Nothing
+        Return ReportFactory.GetAddInAttribute(Me.GetType).SmartList.Title
     End Function
     Protected Function getSortedColumns() As System.Collections.Generic.List(Of Reports.SortInfo)
         Return Nothing
@@ -23,6 +24,6 @@ Public Class Group
         End Get
     End Property
     Public Overrides Function UniqueIdentifier() As String
-        Return Nothing
+        Return ReportFactory.GetAddInAttribute(Me.GetType).SmartList.ID
     End Function
 End Class

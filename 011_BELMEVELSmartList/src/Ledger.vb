@@ -8,9 +8,10 @@ Imports BELMEVEL.Reports
 Public Class Ledger
     Inherits BaseSmartListItem
     Public Sub New()
+        MyBase.New("Z00140")
     End Sub
     Public Overrides Function Name() As String
-        Return Nothing
+        Return ReportFactory.GetAddInAttribute(Me.GetType).SmartList.Title
     End Function
     Protected Function getSortedColumns() As System.Collections.Generic.List(Of Reports.SortInfo)
         Return Nothing
@@ -26,6 +27,6 @@ Public Class Ledger
         End Get
     End Property
     Public Overrides Function UniqueIdentifier() As String
-        Return Nothing
+        Return ReportFactory.GetAddInAttribute(Me.GetType).SmartList.ID
     End Function
 End Class

@@ -8,8 +8,12 @@ Imports BELMEVEL.Reports
 Public Class ManufacturingOrder
     Inherits BaseSmartListItem
 
+    Public Sub New()
+        MyBase.New("Z00011")
+    End Sub
+
     Public Overrides Function Name() As String
-        Return Nothing
+        Return ReportFactory.GetAddInAttribute(Me.GetType).SmartList.Title
     End Function
 
     Protected Function getSortedColumns() As System.Collections.Generic.List(Of Reports.SortInfo)
@@ -34,7 +38,7 @@ Public Class ManufacturingOrder
     End Function
 
     Public Overrides Function UniqueIdentifier() As String
-        Return Nothing
+        Return ReportFactory.GetAddInAttribute(Me.GetType).SmartList.ID
     End Function
 
     ''' <summary>

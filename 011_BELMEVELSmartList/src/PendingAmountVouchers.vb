@@ -7,9 +7,10 @@ Imports BELMEVEL.Reports
 Public Class PendingAmountVouchers
     Inherits BaseSmartListItem
     Public Sub New()
+        MyBase.New("Z00150")
     End Sub
     Public Overrides Function Name() As String
-        Return Nothing
+        Return ReportFactory.GetAddInAttribute(Me.GetType).SmartList.Title
     End Function
     Protected Function getSortedColumns() As System.Collections.Generic.List(Of Reports.SortInfo)
         Return Nothing
@@ -33,6 +34,6 @@ Public Class PendingAmountVouchers
     End Function
 
     Public Overrides Function UniqueIdentifier() As String
-        Return Nothing
+        Return ReportFactory.GetAddInAttribute(Me.GetType).SmartList.ID
     End Function
 End Class

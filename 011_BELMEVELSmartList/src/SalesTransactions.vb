@@ -8,8 +8,12 @@ Imports BELMEVEL.Reports
 Public Class SalesTransactions
     Inherits BaseSmartListItem
 
+    Public Sub New()
+        MyBase.New("Z00030")
+    End Sub
+
     Public Overrides Function Name() As String
-        Return Nothing
+        Return ReportFactory.GetAddInAttribute(Me.GetType).SmartList.Title
     End Function
 
     Protected Function getSortedColumns() As System.Collections.Generic.List(Of Reports.SortInfo)
@@ -31,7 +35,7 @@ Public Class SalesTransactions
     End Function
 
     Public Overrides Function UniqueIdentifier() As String
-        Return Nothing
+        Return ReportFactory.GetAddInAttribute(Me.GetType).SmartList.ID
     End Function
 
     ''' <summary>

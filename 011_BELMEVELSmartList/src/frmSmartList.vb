@@ -67,7 +67,7 @@ Imports System.IO
 		view.OptionsLayout.StoreVisualOptions = SLI.AutoSave
 
 		'Set Column Layout
-		Dim colLayout As ColumnLayout = SLI.ColumnLayouts(0)
+		Dim colLayout As ColumnLayout = If(SLI.ColumnLayouts.Count > 0, SLI.ColumnLayouts(0), New ColumnLayout)
 
 		'Set Footer visibility
 		view.OptionsView.ShowFooter = SLI.ShowFooters
@@ -89,7 +89,7 @@ Imports System.IO
 			' rethrown after Finally, so FormatGrid is skipped.
 			grd.BeginUpdate()
 			SLI = value
-			grd.MainView = SLI.mainView
+			If SLI.mainView IsNot Nothing Then grd.MainView = SLI.mainView
 			CustomizeView(GridView1)
 			grd.DataSource = SLI.DataTable
 		Catch ex As UserException
@@ -180,7 +180,7 @@ Imports System.IO
 	Private Sub GridView1_DoubleClick(ByVal sender As Object, ByVal e As EventArgs)
 	End Sub
 
-	Private Sub GridView1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+	Private Sub GridView1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles GridView1.KeyDown
 		'Ctrl+Del Delete records
 		Select Case e.KeyCode
 			Case Keys.Delete
@@ -198,28 +198,28 @@ Imports System.IO
 #Region " Export and print "
 
 
-	Private Sub BarButtonItemExcel_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+	Private Sub BarButtonItemExcel_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonExcel.ItemClick
 		ExportTo("Microsoft Excel Worksheets|*.xls", ".xls", New ExportToHandler(AddressOf grd.ExportToXls))
 
 	End Sub
 
-	Private Sub BarButtonPDF_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+	Private Sub BarButtonPDF_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonPDF.ItemClick
 		ExportTo("Portable Document Files|*.pdf", ".pdf", New ExportToHandler(AddressOf grd.ExportToPdf))
 	End Sub
 
-	Private Sub BarButtonHTML_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+	Private Sub BarButtonHTML_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonHTML.ItemClick
 		ExportTo("HyperText Markup Language|*.htm,*.html", ".html", New ExportToHandler(AddressOf grd.ExportToHtml))
 	End Sub
 
-	Private Sub BarButtonMHT_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+	Private Sub BarButtonMHT_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonMHT.ItemClick
 		ExportTo("Html 4.0|*.mht", ".mht", New ExportToHandler(AddressOf grd.ExportToMht))
 	End Sub
 
-	Private Sub BarButtonRTF_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+	Private Sub BarButtonRTF_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonRTF.ItemClick
 		ExportTo("Rich Text Format|*.rtf", ".rtf", New ExportToHandler(AddressOf grd.ExportToRtf))
 	End Sub
 
-	Private Sub BarButtonText_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+	Private Sub BarButtonText_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonText.ItemClick
 		ExportTo("Text File|*.txt", ".txt", New ExportToHandler(AddressOf grd.ExportToText))
     End Sub
 
@@ -328,31 +328,31 @@ Imports System.IO
 
 #Region " Report/Summary menus "
 
-	Private Sub BarButtonItemPreview_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+	Private Sub BarButtonItemPreview_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonPreview.ItemClick, BarButtonPreview1.ItemClick
 		' Preview goes through the HTML export dialog.
 		ExportTo("HyperText Markup Language|*.htm,*.html", ".html", AddressOf grd.ExportToHtml)
 	End Sub
 
-	Private Sub BarButtonColumnChooser_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+	Private Sub BarButtonColumnChooser_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonColumnChooser.ItemClick, BarButtonColumnChooser1.ItemClick
 		GridView1.ColumnsCustomization()
 	End Sub
 
-	Private Sub BarButtonGroupByBox_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+	Private Sub BarButtonGroupByBox_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonGroupByBox.ItemClick, BarButtonItem22.ItemClick
 		GridView1.OptionsView.ShowGroupPanel = Not GridView1.OptionsView.ShowGroupPanel
 	End Sub
 
-	Private Sub GridView1_EndGrouping(ByVal sender As Object, ByVal e As EventArgs)
+	Private Sub GridView1_EndGrouping(ByVal sender As Object, ByVal e As EventArgs) Handles GridView1.EndGrouping
 		' Keeps the pressed state of BarButtonItem22 in step with the group panel after grouping.
 		BarButtonItem22.Down = GridView1.OptionsView.ShowGroupPanel
 	End Sub
 
 
-	Private Sub BarButtonFullExpand_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+	Private Sub BarButtonFullExpand_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonFullExpand.ItemClick, BarButtonFullExpand1.ItemClick
 
 		ExpandAllRows(CType(grd.MainView, GridView))
 	End Sub
 
-	Private Sub BarButtonFullCollapse_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+	Private Sub BarButtonFullCollapse_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonFullCollapse.ItemClick, BarButtonFullCollapse1.ItemClick
 
 		Dim MasterView As GridView = CType(grd.MainView, GridView)
 		MasterView.CollapseAllDetails()
@@ -421,7 +421,8 @@ Imports System.IO
 
 	End Sub
 
-	Private Sub BarButtonClose_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+	Private Sub BarButtonClose_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonClose.ItemClick, BarButtonClose1.ItemClick
+		Me.Close()
 	End Sub
 
 #End Region
@@ -438,7 +439,7 @@ Imports System.IO
 		End Select
 	End Sub
 
-	Private Sub frmSmartList_Load(ByVal sender As Object, ByVal e As EventArgs)
+	Private Sub frmSmartList_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 		LoadViews()
 	End Sub
 
@@ -477,6 +478,8 @@ Imports System.IO
 		' Set before this method attaches its handlers, so this first selection does not go
 		' through cboViews_EditValueChanged. It selects the third view name.
 		cboViews.ItemIndex = 2
+		' A window opened on a list shows that list.
+		If SLI IsNot Nothing Then cboViews.EditValue = SLI.Title
 		AddHandler cboViews.Properties.ButtonClick, AddressOf cboViews_ButtonClick
 		AddHandler cboViews.EditValueChanged, AddressOf cboViews_EditValueChanged
 
@@ -515,7 +518,7 @@ Imports System.IO
 		populateGrid(SLI)
 	End Sub
 
-	Private Sub BarButtonSave_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+	Private Sub BarButtonSave_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonSave.ItemClick, BarButtonSave1.ItemClick
 		BELMEVEL.Reports.SmartListViews.SaveSmartList(SLI)
 	End Sub
 
@@ -524,7 +527,7 @@ Imports System.IO
 
 	End Sub
 
-	Private Sub BarButtonFilter_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+	Private Sub BarButtonFilter_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonFilter.ItemClick, BarButtonFilter1.ItemClick, BarButtonItem15.ItemClick
 		GridView1.ShowFilterEditor()
 	End Sub
 
@@ -532,11 +535,11 @@ Imports System.IO
 
 	End Sub
 
-	Private Sub bbiCustomise_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+	Private Sub bbiCustomise_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiCustomise.ItemClick, BarButtonItem19.ItemClick
 		frmCustomise.CustomiseView(SLI, CType(grd.MainView, GridView))
 	End Sub
 
-	Private Sub BarButtonRefresh_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+	Private Sub BarButtonRefresh_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonRefresh.ItemClick
 		LoadViews()
 	End Sub
 

@@ -142,4 +142,24 @@ Public Class DatabaseTests
             Assert.Equal(2, grd.Rows.Count)
         End Using
     End Sub
+    <Fact>
+    Public Sub BrandsListReturnsTheBrandRowsOfTheCompany()
+        Recreate("Brand", "Symbol NVARCHAR(20), Name NVARCHAR(50), Entity NVARCHAR(20), [Alert] NVARCHAR(20), [User ID] INT, Users NVARCHAR(20), [Data Entity] NVARCHAR(20), UID INT, CUID INT",
+                 "'B1', 'Acme', '', '', 1, '', '', 1, 1", "'B2', 'Zeta', '', '', 1, '', '', 2, 2")
+        Dim brands As New Brand
+        Assert.Equal("Brands", brands.Title)
+        Assert.Equal({"Acme", "Zeta"}, brands.DataTable.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Name"))).OrderBy(Function(s) s).ToArray())
+        Assert.Null(New PendingAmountVouchers().DataSet)
+    End Sub
+
+    <Fact>
+    Public Sub SmartListWindowShowsTheRowsOfTheListItOpensOn()
+        Recreate("[Manufacturer]", "Symbol NVARCHAR(20), Name NVARCHAR(50)", "'M1', 'Maker One'", "'M2', 'Maker Two'", "'M3', 'Maker Three'")
+        Using f As New frmSmartList(New Manufacturer)
+            f.Show()
+            System.Windows.Forms.Application.DoEvents()
+            Assert.Equal(3, GridOf(f, "grd").Rows.Count)
+            Assert.Equal("Manufacturers", CStr(DirectCast(f.Controls.Find("cboViews", True).Single(), DevExpress.XtraEditors.LookUpEdit).EditValue))
+        End Using
+    End Sub
 End Class

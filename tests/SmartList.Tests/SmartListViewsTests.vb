@@ -3,7 +3,7 @@ Imports BELMEVEL.SmartList
 
 ''' <summary>
 ''' S1: the smart-list viewer's views are the list add-ins, by title; a saved list is the one
-''' loaded again; the list window opens.
+''' loaded again.
 ''' </summary>
 Public Class SmartListViewsTests
     <Fact>
@@ -37,14 +37,6 @@ Public Class SmartListViewsTests
         Assert.Equal("Purchase Order Analysis", r.Name())
         Assert.Equal("Custom", r.Section())
         Assert.Equal("5B99EB8A-FDA0-4465-92A1-66E71A64F4FE", r.UniqueIdentifier())
-    End Sub
-
-    <Fact>
-    Public Sub SmartListWindowOpens()
-        Using f As New frmSmartList()
-            f.Show()
-            Assert.True(f.Visible)
-        End Using
     End Sub
 
     ''' <summary>

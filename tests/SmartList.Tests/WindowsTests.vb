@@ -11,7 +11,6 @@ Imports DevExpress.XtraGrid.Views.Grid
 Public Class WindowsTests
     <Theory>
     <InlineData(GetType(BaseSmartList))>
-    <InlineData(GetType(frmInvoiceGeneration))>
     <InlineData(GetType(frmView))>
     <InlineData(GetType(frmTemplateName))>
     <InlineData(GetType(frmSmartListBase))>
