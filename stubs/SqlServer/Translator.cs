@@ -54,6 +54,7 @@ namespace SqlServer
         public List<Tok> TranslateTokens(List<Tok> input)
         {
             var t = new List<Tok>(input);
+            AliasAssignments(t);
             var o = new List<Tok>();
             if (t.Count > 1 && t[0].Is("DELETE"))
             {
@@ -189,6 +190,32 @@ namespace SqlServer
                 o.Add(k);
             }
             return o;
+        }
+
+        /// <summary>T-SQL's select items "alias = expression" become "expression AS alias".</summary>
+        static void AliasAssignments(List<Tok> t)
+        {
+            for (int s = 0; s < t.Count; s++)
+            {
+                if (!t[s].Is("SELECT")) continue;
+                int depth = 0, start = s + 1;
+                for (int j = s + 1; j <= t.Count; j++)
+                {
+                    bool end = j == t.Count;
+                    if (!end && t[j].IsOp("(")) { depth++; continue; }
+                    if (!end && t[j].IsOp(")") && depth-- > 0) continue;
+                    end = end || depth < 0 || (depth == 0 && (t[j].Is("FROM") || t[j].Is("INTO") || t[j].Is("WHERE") || t[j].Is("UNION") || t[j].Is("ORDER") || t[j].Is("GROUP")));
+                    if (!end && !(depth == 0 && t[j].IsOp(","))) continue;
+                    if (j - start >= 3 && t[start].IsName && t[start + 1].IsOp("="))
+                    {
+                        Tok alias = t[start];
+                        t.RemoveRange(start, 2); j -= 2;
+                        t.InsertRange(j, new[] { Raw("AS"), alias }); j += 2;
+                    }
+                    if (end) break;
+                    start = j + 1;
+                }
+            }
         }
 
         static bool IsDbo(Tok t) { return t.IsName && string.Equals(t.Text, "dbo", StringComparison.OrdinalIgnoreCase); }
