@@ -58,7 +58,7 @@ Public Class frmContacts
     Private Sub CustomizeCardView(ByVal view As DevExpress.XtraGrid.Views.Card.CardView)
         view.MaximumCardColumns = 1
     End Sub
-    Private Sub RadioGroup1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioGroup1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rgContactsView.SelectedIndexChanged
         ' Any index other than 0 shows the detailed card view.
         If rgContactsView.SelectedIndex = 0 Then grd.MainView = CardViewBasic Else grd.MainView = CardViewDetailed
     End Sub
@@ -87,7 +87,8 @@ Public Class frmContacts
     Private Sub frmContacts_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub bbiClose_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub bbiClose_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiClose.ItemClick
+        Me.Close()
     End Sub
 
 End Class

@@ -140,6 +140,10 @@ Public Class DatabaseTests
             Dim grd = GridOf(f, "grd")
             Assert.IsType(Of DevExpress.XtraGrid.Views.Card.CardView)(grd.MainView)
             Assert.Equal(2, grd.Rows.Count)
+            Dim basic = grd.MainView
+            DirectCast(f.Controls.Find("rgContactsView", True).Single(), DevExpress.XtraEditors.RadioGroup).SelectedIndex = 1
+            Assert.NotSame(basic, grd.MainView)
+            Assert.IsType(Of DevExpress.XtraGrid.Views.Card.CardView)(grd.MainView)
         End Using
     End Sub
     <Fact>
