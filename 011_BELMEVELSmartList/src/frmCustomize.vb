@@ -23,6 +23,7 @@ Partial Friend Class frmCustomize
         Me.IsFirstTimeOpened = IsFirstTimeOpened
     End Sub
     Private Sub frmCustomize_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If DisplayOptions Is Nothing Then FillDisplayOptions()
         grd.Enabled = True
         sBlankValues = ""
         sStr = ""

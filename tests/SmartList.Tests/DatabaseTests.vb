@@ -166,4 +166,17 @@ Public Class DatabaseTests
             Assert.Equal("Manufacturers", CStr(DirectCast(f.Controls.Find("cboViews", True).Single(), DevExpress.XtraEditors.LookUpEdit).EditValue))
         End Using
     End Sub
+    <Fact>
+    Public Sub BarcodeLabelsWindowOffersTheSheetFormatsAndPresetsTheFirst()
+        Recreate("Uom_Conversion", "Row INT, [Column] INT", "3, 6", "6, 6")
+        Recreate("ITEM", "Part_No NVARCHAR(20), Name NVARCHAR(50)")
+        Dim t = GetType(SmartListView).Assembly.GetType("BELMEVEL.SmartList.frmCustomize")
+        Using f = DirectCast(Activator.CreateInstance(t, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic, Nothing, New Object() {True}, Nothing), System.Windows.Forms.Form)
+            f.Show()
+            Dim row = DirectCast(f.Controls.Find("numUpDownRow", True).Single(), DevExpress.XtraEditors.SpinEdit)
+            Assert.Equal(2, DirectCast(f.Controls.Find("cmbLabelFormat", True).Single(), System.Windows.Forms.ComboBox).Items.Count)
+            Assert.Equal(3D, CDec(row.Value))
+            f.DialogResult = System.Windows.Forms.DialogResult.OK
+        End Using
+    End Sub
 End Class

@@ -27,14 +27,6 @@ Public Class WindowsTests
     End Function
 
     <Fact>
-    Public Sub BarcodeLabelsWindowOpens()
-        Dim t = GetType(SmartListView).Assembly.GetType("BELMEVEL.SmartList.frmCustomize")
-        Using f = DirectCast(Activator.CreateInstance(t, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic, Nothing, New Object() {True}, Nothing), Form)
-            Assert.NotNull(f)
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub GridLayoutIsSavedAsANamedTemplate()
         Dim dt As New DataTable
         dt.Columns.Add("Name")
