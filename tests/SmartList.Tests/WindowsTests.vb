@@ -39,8 +39,12 @@ Public Class WindowsTests
             host.Show()
             view.Columns.ColumnByFieldName("City").Caption = "Town"
             view.Columns.ColumnByFieldName("Name").Visible = False
-            SharedSmartListFunctions.BaseView = view
-            SharedSmartListFunctions.SaveLayout(True, "TEST-LIST", "Mine")
+            Using dlg As New frmTemplateName With {.UniqueIdentifier = "TEST-LIST", .GridView = view}
+                dlg.Show()
+                dlg.Controls.Find("TextEdit1", True).Single().Text = "Mine"
+                DirectCast(dlg.Controls.Find("ButtonSave", True).Single(), Button).PerformClick()
+                Assert.Equal(DialogResult.OK, dlg.DialogResult)
+            End Using
         End Using
         Dim file = SharedSmartListFunctions.LayoutFile("TEST-LIST", "Mine")
         Dim x = Xml.Linq.XElement.Load(file)
