@@ -140,6 +140,43 @@ Public Class DatabaseTests
             Dim grd = GridOf(f, "grd")
             Assert.IsType(Of DevExpress.XtraGrid.Views.Card.CardView)(grd.MainView)
             Assert.Equal(2, grd.Rows.Count)
+            Dim basic = grd.MainView
+            DirectCast(f.Controls.Find("rgContactsView", True).Single(), DevExpress.XtraEditors.RadioGroup).SelectedIndex = 1
+            Assert.NotSame(basic, grd.MainView)
+            Assert.IsType(Of DevExpress.XtraGrid.Views.Card.CardView)(grd.MainView)
+        End Using
+    End Sub
+    <Fact>
+    Public Sub BrandsListReturnsTheBrandRowsOfTheCompany()
+        Recreate("Brand", "Symbol NVARCHAR(20), Name NVARCHAR(50), Entity NVARCHAR(20), [Alert] NVARCHAR(20), [User ID] INT, Users NVARCHAR(20), [Data Entity] NVARCHAR(20), UID INT, CUID INT",
+                 "'B1', 'Acme', '', '', 1, '', '', 1, 1", "'B2', 'Zeta', '', '', 1, '', '', 2, 2")
+        Dim brands As New Brand
+        Assert.Equal("Brands", brands.Title)
+        Assert.Equal({"Acme", "Zeta"}, brands.DataTable.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Name"))).OrderBy(Function(s) s).ToArray())
+        Assert.Null(New PendingAmountVouchers().DataSet)
+    End Sub
+
+    <Fact>
+    Public Sub SmartListWindowShowsTheRowsOfTheListItOpensOn()
+        Recreate("[Manufacturer]", "Symbol NVARCHAR(20), Name NVARCHAR(50)", "'M1', 'Maker One'", "'M2', 'Maker Two'", "'M3', 'Maker Three'")
+        Using f As New frmSmartList(New Manufacturer)
+            f.Show()
+            System.Windows.Forms.Application.DoEvents()
+            Assert.Equal(3, GridOf(f, "grd").Rows.Count)
+            Assert.Equal("Manufacturers", CStr(DirectCast(f.Controls.Find("cboViews", True).Single(), DevExpress.XtraEditors.LookUpEdit).EditValue))
+        End Using
+    End Sub
+    <Fact>
+    Public Sub BarcodeLabelsWindowOffersTheSheetFormatsAndPresetsTheFirst()
+        Recreate("Uom_Conversion", "Row INT, [Column] INT", "3, 6", "6, 6")
+        Recreate("ITEM", "Part_No NVARCHAR(20), Name NVARCHAR(50)")
+        Dim t = GetType(SmartListView).Assembly.GetType("BELMEVEL.SmartList.frmCustomize")
+        Using f = DirectCast(Activator.CreateInstance(t, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic, Nothing, New Object() {True}, Nothing), System.Windows.Forms.Form)
+            f.Show()
+            Dim row = DirectCast(f.Controls.Find("numUpDownRow", True).Single(), DevExpress.XtraEditors.SpinEdit)
+            Assert.Equal(2, DirectCast(f.Controls.Find("cmbLabelFormat", True).Single(), System.Windows.Forms.ComboBox).Items.Count)
+            Assert.Equal(3D, CDec(row.Value))
+            f.DialogResult = System.Windows.Forms.DialogResult.OK
         End Using
     End Sub
 End Class

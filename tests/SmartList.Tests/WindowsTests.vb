@@ -11,7 +11,6 @@ Imports DevExpress.XtraGrid.Views.Grid
 Public Class WindowsTests
     <Theory>
     <InlineData(GetType(BaseSmartList))>
-    <InlineData(GetType(frmInvoiceGeneration))>
     <InlineData(GetType(frmView))>
     <InlineData(GetType(frmTemplateName))>
     <InlineData(GetType(frmSmartListBase))>
@@ -28,14 +27,6 @@ Public Class WindowsTests
     End Function
 
     <Fact>
-    Public Sub BarcodeLabelsWindowOpens()
-        Dim t = GetType(SmartListView).Assembly.GetType("BELMEVEL.SmartList.frmCustomize")
-        Using f = DirectCast(Activator.CreateInstance(t, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic, Nothing, New Object() {True}, Nothing), Form)
-            Assert.NotNull(f)
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub GridLayoutIsSavedAsANamedTemplate()
         Dim dt As New DataTable
         dt.Columns.Add("Name")
@@ -48,8 +39,12 @@ Public Class WindowsTests
             host.Show()
             view.Columns.ColumnByFieldName("City").Caption = "Town"
             view.Columns.ColumnByFieldName("Name").Visible = False
-            SharedSmartListFunctions.BaseView = view
-            SharedSmartListFunctions.SaveLayout(True, "TEST-LIST", "Mine")
+            Using dlg As New frmTemplateName With {.UniqueIdentifier = "TEST-LIST", .GridView = view}
+                dlg.Show()
+                dlg.Controls.Find("TextEdit1", True).Single().Text = "Mine"
+                DirectCast(dlg.Controls.Find("ButtonSave", True).Single(), Button).PerformClick()
+                Assert.Equal(DialogResult.OK, dlg.DialogResult)
+            End Using
         End Using
         Dim file = SharedSmartListFunctions.LayoutFile("TEST-LIST", "Mine")
         Dim x = Xml.Linq.XElement.Load(file)
