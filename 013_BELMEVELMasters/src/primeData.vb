@@ -1,4 +1,4 @@
-Namespace Global.DAL
+Namespace DAL
     ''' <summary>
     ''' Data of the project screens: creates, saves and lists projects and project statuses. The
     ''' records it creates stay in its views until saved; CancelEntry drops what was not saved.
