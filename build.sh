@@ -8,11 +8,12 @@ tests=$(ls tests/*/bin/Release/*.Tests.dll 2>/dev/null || true)
 if [ -z "$tests" ]; then echo "0 passed, 0 failed"; exit 1; fi
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 export MONO_IOMAP=all
-# Without a display, the test runs go inside one Xvfb server of their own.
+# Without a display, the test runs go inside one Xvfb server of their own; -noreset keeps it
+# from resetting (and refusing connections) each time the last test process leaves.
 if [ -z "${DISPLAY:-}" ]; then
   for n in $(seq 90 250); do
     [ -e "/tmp/.X$n-lock" ] && continue
-    Xvfb ":$n" -screen 0 1280x1024x24 -nolisten tcp >/dev/null 2>&1 &
+    Xvfb ":$n" -screen 0 1280x1024x24 -nolisten tcp -noreset >/dev/null 2>&1 &
     xvfb=$!; sleep 1
     if kill -0 "$xvfb" 2>/dev/null; then export DISPLAY=":$n"; break; fi
   done

@@ -8,5 +8,5 @@ exe=010_BELMEVEL/src/bin/Release/BELMEVEL.exe
 port="${SQLSERVER_PORT:-14330}"
 bash stubs/SqlServer/start.sh "$port" "${SQLSERVER_DATA:-data}"
 export TPP_SQL_SERVER="127.0.0.1,$port" MONO_IOMAP=all
-if [ -z "${DISPLAY:-}" ]; then exec xvfb-run -a -s "-screen 0 1280x1024x24" mono "$exe"; fi
+if [ -z "${DISPLAY:-}" ]; then exec xvfb-run -a -s "-screen 0 1280x1024x24 -noreset" mono "$exe"; fi
 exec mono "$exe"

@@ -602,7 +602,7 @@ Public Class MasterBaseNew
 
     End Sub
     Protected Overrides Sub WndProc(ByRef m As Message)
-
+        MyBase.WndProc(m)
     End Sub
     'Themes Begin
     Protected Overridable Sub UpdateTheme()

@@ -26,7 +26,7 @@ Public Module WindowView
         Return HomeModule
     End Function
 
-    ''' <summary>Opens the screen whose window ID is sWID through the home module (none handed in: nothing).</summary>
+    ''' <summary>Tells the home module the screen of sWID is about to open (none handed in: nothing).</summary>
     Public Sub ShowHomeModule(ByVal sWID As String)
         If HomeModule IsNot Nothing Then CType(HomeModule, IHome).ShowHomeModule(sWID)
     End Sub

@@ -1167,6 +1167,7 @@ Partial Class frmTestLedger
         Me.Controls.Add(Me.rdoType)
         Me.Controls.Add(Me.pnlNew)
         Me.Controls.Add(Me.BottomtoolStrip)
+        Me.Controls.Add(Me.Panel4)
         Me.TableLayoutPanel.SetColumnSpan(Me, 2)
         Me.Controls.SetChildIndex(Me.Panel4, 0)
         Me.Controls.SetChildIndex(Me.barDockControlLeft, 0)

@@ -149,7 +149,7 @@ Partial Public Class frmTestLedger
                     row("Dr/Cr") = 0
                     mLedgerDataTable.Rows.Add(row)
                 Next
-                mGroupDataTable.Merge(db.GetDataTableSQL("SELECT ID, Name FROM [Group]"))
+                mGroupDataTable.Merge(db.GetDataTableSQL("SELECT GroupID AS ID, Name FROM [Group]"))
         End Select
     End Sub
 

@@ -141,4 +141,25 @@ Public Class CompanyScreensTests
             companies.Dispose()
         End Try
     End Sub
+    <Fact>
+    Public Sub AltMOpensTheMastersGalleryWhoseLedgerEntryOpensTheLedgerScreenInTheMainWindow()
+        Dim companies As New BELMEVEL.CompanyCollection
+        companies.OpenCompany("HomeCo", True)
+        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            main.Show()
+            Application.DoEvents()
+            main.GetType().GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, New Object() {New Message, Keys.Alt Or Keys.M})
+            Dim list As ListView = main.MdiChildren.OfType(Of MasterForm)().Single().Controls.OfType(Of ListView)().Single()
+            list.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "Accounts: Ledger").Selected = True
+            GetType(ListView).GetMethod("OnItemActivate", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(list, New Object() {EventArgs.Empty})
+            Assert.Single(main.MdiChildren, Function(f) f.GetType().Name = "frmTestLedger")
+        Finally
+            main.Hide()
+            main.Dispose()
+            Singleton.BELMEVELInstance = Nothing
+            companies.Dispose()
+        End Try
+    End Sub
 End Class

@@ -19,11 +19,6 @@ Public Class StandIn
     Public ReadOnly Root As String
 
     Public Sub New()
-        ' Mono's Windows Forms, which the program's classes reach, opens the X display on first
-        ' use; on a two-core machine that fails now and then once the server process below has
-        ' been started, so the display is opened first.
-        Using display As New System.Windows.Forms.Control()
-        End Using
         Dim dir As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
         While dir IsNot Nothing AndAlso Not File.Exists(Path.Combine(dir.FullName, "stubs", "SqlServer", "start.sh"))
             dir = dir.Parent

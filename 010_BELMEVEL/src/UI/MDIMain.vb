@@ -28,6 +28,7 @@ Namespace UI
 
 Partial Public Class MDIMain
     Inherits HotKeyForm
+    Implements IHome
 
 #Region "Member Variables"
     Private MDIClientctrl As Form
@@ -307,6 +308,7 @@ Partial Public Class MDIMain
         'Get windows handle of this form
         Try
 
+            BELMEVEL.Masters.WindowView.HomeModule = Me
             mDBHandle = Get_DB_Handle
             mWindowsHandle = Get_Windows_Handle(Me)
             MdiClient1.Dock = DockStyle.None
@@ -389,6 +391,16 @@ Partial Public Class MDIMain
     Friend Function CloseOnNavigation() As Boolean
         Return CloseOnNavigation(-1)
     End Function
+
+    ''' <summary>A master screen of sWID is about to open over the main window: the main window comes to the front.</summary>
+    Public Sub ShowHomeModule(ByVal sWID As String) Implements IHome.ShowHomeModule
+        Activate()
+    End Sub
+
+    ''' <summary>A screen has closed: the home page reads the company's data again.</summary>
+    Public Sub UpdateHomeModule() Implements IHome.UpdateHomeModule
+        If HomePage IsNot Nothing AndAlso Not HomePage.IsDisposed Then HomePage.LoadForm()
+    End Sub
 
     Private Sub ProcessNavigateCommand(ByVal accl As Accelerators)
         Dim gallery As Form = Nothing

@@ -11,8 +11,27 @@ Namespace UI
         ''' <summary>Open each screen in its own window instead of reusing this one.</summary>
         Public ShowMultipleWindow As Boolean
 
+        Private WithEvents lvMasters As New ListView With {.Dock = DockStyle.Fill, .View = View.List, .MultiSelect = False, .Sorting = SortOrder.Ascending}
+
+        ''' <summary>Lists every master screen the masters part opens (MasterFactory), by its window ID in WID.Masters.</summary>
         Public Sub New()
             Text = "Masters"
+            Controls.Add(lvMasters)
+            For Each group As Type In GetType(WID.Masters.Accounts).Assembly.GetTypes()
+                If group.Namespace Is Nothing OrElse Not group.Namespace.StartsWith("BELMEVEL.WID.Masters") Then Continue For
+                For Each field As Reflection.FieldInfo In group.GetFields()
+                    Dim sWID As String = TryCast(field.GetValue(Nothing), String)
+                    If field.IsLiteral AndAlso sWID IsNot Nothing AndAlso BELMEVEL.Masters.MasterFactory.GetFormType(sWID) IsNot Nothing Then
+                        lvMasters.Items.Add(New ListViewItem(group.Name & ": " & field.Name) With {.Tag = sWID})
+                    End If
+                Next
+            Next
+        End Sub
+
+        ''' <summary>Opens the chosen master screen (double click or Enter).</summary>
+        Private Sub lvMasters_ItemActivate(ByVal sender As Object, ByVal e As EventArgs) Handles lvMasters.ItemActivate
+            If lvMasters.SelectedItems.Count = 0 Then Exit Sub
+            Call New BELMEVEL.Masters.MasterFactory().Show(CStr(lvMasters.SelectedItems(0).Tag))
         End Sub
 
         Public Shared Property DefInstance() As MasterForm

@@ -27,7 +27,14 @@ namespace DevExpress.XtraBars
         public BarItems Items { get; private set; }
         public List<BarDockControl> DockControls { get; } = new List<BarDockControl>();
         public List<RepositoryItem> RepositoryItems { get; } = new List<RepositoryItem>();
-        public Control Form { get; set; }
+        private Control form;
+
+        /// <summary>The form the bars belong to; its dock controls go onto it, as the designers expect.</summary>
+        public Control Form
+        {
+            get { return form; }
+            set { form = value; PlaceDockControls(); }
+        }
         public Bar MainMenu { get; set; }
         public int MaxItemId { get; set; }
         public BarAndDockingController Controller { get; set; }
@@ -40,7 +47,14 @@ namespace DevExpress.XtraBars
         }
 
         public void BeginInit() { initializing = true; }
-        public void EndInit() { initializing = false; Rebuild(); }
+        public void EndInit() { initializing = false; PlaceDockControls(); Rebuild(); }
+
+        private void PlaceDockControls()
+        {
+            if (form == null) return;
+            foreach (BarDockControl c in DockControls)
+                if (c.Parent == null) form.Controls.Add(c);
+        }
 
         /// <summary>Builds (again) the strip of every bar.</summary>
         internal void Rebuild()
