@@ -176,6 +176,82 @@ Public Class BaseDlgReportCustomize
     Public Overridable Sub Reset()
     End Sub
 
+#Region "Helpers of the dialogs"
+    ''' <summary>Set by a dialog to leave out the chart / functional dates tab.</summary>
+    Protected _bHideChartTabIndex As Boolean
+    Protected _bHideFunctionalDatesTabIndex As Boolean
+    ''' <summary>The report window the dialog customizes (a dialog casts it to its report).</summary>
+    Protected Friend m_rptAssociatedReport As Object
+    ''' <summary>How the report's settings are inherited (ClsReportCustomize.GetInheritType).</summary>
+    Protected InheritType As Object
+    ''' <summary>The dialog's controls, gathered by AddControlsToCollection.</summary>
+    Protected ReadOnly CustomizeControls As New List(Of Control)
+
+    ''' <summary>The control or options the dialog was opened for (selectControl).</summary>
+    Protected ReadOnly Property ctlSelectedParamControl() As Object
+        Get
+            Return selectControl
+        End Get
+    End Property
+
+    ''' <summary>Texts show as designed: the program has one language.</summary>
+    Protected Sub TranslateMyGUI()
+    End Sub
+
+    ''' <summary>Gives the focus to the control asked for (when it is one of the dialog's controls).</summary>
+    Protected Sub SetControlActive(ByVal ctl As Object)
+        Dim c As Control = TryCast(ctl, Control)
+        If c IsNot Nothing AndAlso Me.Contains(c) Then Me.ActiveControl = c
+    End Sub
+
+    ''' <summary>Shows the font and chart tabs only when the dialog was opened with them.</summary>
+    Protected Sub EnableDisableTabs()
+        For Each t As KeyValuePair(Of TabPage, Boolean) In New Dictionary(Of TabPage, Boolean) From {{TabPageFont, bFontTab}, {TabPageChart, bChartTab AndAlso Not _bHideChartTabIndex}}
+            If t.Value AndAlso Not BaseTabControl.TabPages.Contains(t.Key) Then BaseTabControl.TabPages.Add(t.Key)
+            If Not t.Value Then BaseTabControl.TabPages.Remove(t.Key)
+        Next
+    End Sub
+
+    ''' <summary>Takes the options the dialog edits and shows the base tabs' part of them.</summary>
+    Protected Sub UpdateDialogBoxControls(ByVal options As Object)
+        Me.prop = options
+        SetControlValues(options)
+    End Sub
+
+    ''' <summary>As UpdateDialogBoxControls, for a dialog whose options sit on the given tab.</summary>
+    Protected Sub UpdateDialogControls(ByVal options As Object, ByVal tab As Control)
+        UpdateDialogBoxControls(options)
+    End Sub
+
+    ''' <summary>Reads the base tabs' controls back into the options.</summary>
+    Protected Sub UpdateCommonReportProperties(ByVal options As Object)
+        GetControlValues(options)
+    End Sub
+
+    ''' <summary>The options with the base tabs' choices read back in.</summary>
+    Protected Function GetFinalObject() As Object
+        If prop IsNot Nothing Then GetControlValues(prop)
+        Return prop
+    End Function
+
+    ''' <summary>The icon of the report window's dialog (the program's logo).</summary>
+    Protected Function GetIconImage(ByVal strWindowID As String) As Icon
+        Return My.Resources.Resources.BELMEVELLogo
+    End Function
+
+    ''' <summary>Gathers the dialog's controls, nested ones included, into CustomizeControls.</summary>
+    Protected Sub AddControlsToCollection()
+        CustomizeControls.Clear()
+        Dim pending As New Stack(Of Control)(New Control() {Me})
+        While pending.Count > 0
+            For Each c As Control In pending.Pop().Controls
+                CustomizeControls.Add(c)
+                pending.Push(c)
+            Next
+        End While
+    End Sub
+#End Region
+
 #Region "IReportCustomizeDialog"
     ''' <summary>Writes the dialog's choices into the options object; each dialog does its own.</summary>
     Public Overridable Sub UpdateReportParameters() Implements IReportCustomizeDialog.UpdateReportParameters

@@ -41,6 +41,13 @@ Namespace Global.BELMEVEL.UI.Controls
         End Property
 
         Public Property EnforceValidation() As Boolean
+        ''' <summary>Designer settings of the box (stored): special characters allowed, the type of
+        ''' its value, the display format, whether a missing date shows, and whether it may be null.</summary>
+        Public Property AllowSPCharInput() As Boolean
+        Public Property DataType() As Type
+        Public Property DisplayFormat() As String
+        Public Property DisplayNullDate() As Boolean
+        Public Property NullValue() As Object
         Public Property OutOfRangeErrorMessage() As String
         Public Property Border3DStyle() As Border3DStyle
 

@@ -12,7 +12,20 @@ Namespace Global.BELMEVEL.UI.Controls
             DateOnly
         End Enum
 
-        Public Property NullValue() As Date
+        Public Shadows Property NullValue() As Date
+        ''' <summary>Input mask and selected entry as the designer and saved options set them (stored).</summary>
+        Public Property Mask() As String
+        Public Property SelectedIndex() As Integer
+
+        ''' <summary>The date as text (e.g. "1-Apr-2025"); Value reads it.</summary>
+        Public Property DateValue() As String
+            Get
+                Return Text
+            End Get
+            Set(ByVal value As String)
+                Text = value
+            End Set
+        End Property
         ''' <summary>The text a blank date stands for (e.g. "01-JAN-40").</summary>
         Public Property ValueDefault() As String
 

@@ -81,6 +81,18 @@ namespace Syncfusion.Windows.Forms.Grid
         /// <summary>Removes count rows (columns) from 'at' on.</summary>
         public void Remove(int at, int count, bool activate) { RemoveRange(at, at + count - 1); }
         public void Remove(int at) { RemoveRange(at, at); }
+        /// <summary>Moves row (column) 'from' to position 'dest'; a dest outside 1..Count leaves it in place.</summary>
+        public void Move(int from, int dest)
+        {
+            if (from < 1 || from > Count || dest < 1 || dest > Count || dest == from) return;
+            int other = rows ? model.ColCount : model.RowCount;
+            object[] values = new object[other + 1];
+            for (int i = 0; i <= other; i++) values[i] = rows ? model[from, i].CellValue : model[i, from].CellValue;
+            RemoveRange(from, from);
+            InsertRange(dest, 1);
+            for (int i = 0; i <= other; i++) { if (rows) model[dest, i].CellValue = values[i]; else model[i, dest].CellValue = values[i]; }
+        }
+
         /// <summary>Empty rows kept above the captions (stored).</summary>
         public int CaptionHeaderSpaceCount { get; set; }
 

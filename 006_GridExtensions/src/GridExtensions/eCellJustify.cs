@@ -1,0 +1,5 @@
+namespace GridExtensions
+{
+    /// <summary>How a cell's text lines up (DataEntryGrid.CellHorizontalAlign).</summary>
+    public enum eCellJustify { MiddleLeft, MiddleCenter, MiddleRight }
+}
