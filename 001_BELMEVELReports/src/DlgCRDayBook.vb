@@ -121,11 +121,11 @@ Imports BELMEVEL.UI.Controls
 
     Public Sub UpdateReportParameters() Implements IReportCustomizeDialog.UpdateReportParameters
 
-        Dim rpt As DayBook
+        Dim rpt As frmDayBook
         Dim objDisplayOptions As ParamDayBook
 
         ' m_rptAssociatedReport must hold a DayBook, or the cast throws.
-        rpt = CType(m_rptAssociatedReport, DayBook)
+        rpt = CType(m_rptAssociatedReport, frmDayBook)
         objDisplayOptions = CType(GetObjectToSerialize(), ParamDayBook)
         rpt.DisplayOptions = objDisplayOptions
 

@@ -87,11 +87,11 @@ Imports BELMEVEL.UI.Controls
 
     Public Sub UpdateReportParameters() Implements IReportCustomizeDialog.UpdateReportParameters
 
-        Dim rpt As FBTComputation
+        Dim rpt As frmFBT
         Dim objDisplayOptions As ParamFBT
 
         ' m_rptAssociatedReport must hold an FBTComputation, or the cast throws.
-        rpt = CType(m_rptAssociatedReport, FBTComputation)
+        rpt = CType(m_rptAssociatedReport, frmFBT)
         objDisplayOptions = CType(GetObjectToSerialize(), ParamFBT)
 
         rpt.DisplayOptions = objDisplayOptions

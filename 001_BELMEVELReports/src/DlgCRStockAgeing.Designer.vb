@@ -83,7 +83,7 @@ Partial Class DlgCRStockAgeing
         '
         'lblItemName
         '
-        If BELMEVEL.Data.SmartListDataSet.GetSmartList("lblItemName") Is Nothing Then
+        If SmartListDataSet.GetSmartList("lblItemName") Is Nothing Then
             Me.lblItemName.Location = New System.Drawing.Point(16, 16)
         End If
         Me.lblItemName.Name = "lblItemName"
@@ -94,7 +94,7 @@ Partial Class DlgCRStockAgeing
         '
         'lblScaleFactor
         '
-        If BELMEVEL.Data.SmartListDataSet.GetSmartList("lblScaleFactor") Is Nothing Then
+        If SmartListDataSet.GetSmartList("lblScaleFactor") Is Nothing Then
             Me.lblScaleFactor.Location = New System.Drawing.Point(8, 48)
         End If
         Me.lblScaleFactor.Name = "lblScaleFactor"
@@ -105,7 +105,7 @@ Partial Class DlgCRStockAgeing
         '
         'lblAppNames
         '
-        If BELMEVEL.Data.SmartListDataSet.GetSmartList("lblAppNames") Is Nothing Then
+        If SmartListDataSet.GetSmartList("lblAppNames") Is Nothing Then
             Me.lblAppNames.Location = New System.Drawing.Point(8, 80)
         End If
         Me.lblAppNames.Name = "lblAppNames"
@@ -116,7 +116,7 @@ Partial Class DlgCRStockAgeing
         '
         'lblPeriodicityToUse
         '
-        If BELMEVEL.Data.SmartListDataSet.GetSmartList("lblPeriodicityToUse") Is Nothing Then
+        If SmartListDataSet.GetSmartList("lblPeriodicityToUse") Is Nothing Then
             Me.lblPeriodicityToUse.Location = New System.Drawing.Point(8, 112)
         End If
         Me.lblPeriodicityToUse.Name = "lblPeriodicityToUse"
@@ -127,7 +127,7 @@ Partial Class DlgCRStockAgeing
         '
         'lblGraph
         '
-        If BELMEVEL.Data.SmartListDataSet.GetSmartList("lblGraph") Is Nothing Then
+        If SmartListDataSet.GetSmartList("lblGraph") Is Nothing Then
             Me.lblGraph.Location = New System.Drawing.Point(84, 168)
         End If
         Me.lblGraph.Name = "lblGraph"
@@ -138,7 +138,7 @@ Partial Class DlgCRStockAgeing
         '
         'lblShowwithGraph
         '
-        If BELMEVEL.Data.SmartListDataSet.GetSmartList("lblShowwithGraph") Is Nothing Then
+        If SmartListDataSet.GetSmartList("lblShowwithGraph") Is Nothing Then
             Me.lblShowwithGraph.Location = New System.Drawing.Point(83, 144)
         End If
         Me.lblShowwithGraph.Name = "lblShowwithGraph"
@@ -149,7 +149,7 @@ Partial Class DlgCRStockAgeing
         '
         'lblShowGraphwithVal
         '
-        If BELMEVEL.Data.SmartListDataSet.GetSmartList("lblShowGraphwithVal") Is Nothing Then
+        If SmartListDataSet.GetSmartList("lblShowGraphwithVal") Is Nothing Then
             Me.lblShowGraphwithVal.Location = New System.Drawing.Point(8, 216)
         End If
         Me.lblShowGraphwithVal.Name = "lblShowGraphwithVal"
@@ -160,7 +160,7 @@ Partial Class DlgCRStockAgeing
         'pbxOptions
         '
         Me.pbxOptions.Controls.Add(Me.TabControlExt2)
-        If BELMEVEL.Data.SmartListDataSet.GetSmartList("pbxOptions") Is Nothing Then
+        If SmartListDataSet.GetSmartList("pbxOptions") Is Nothing Then
             Me.pbxOptions.Location = New System.Drawing.Point(8, 464)
         End If
         Me.pbxOptions.Name = "pbxOptions"
@@ -172,7 +172,7 @@ Partial Class DlgCRStockAgeing
         Me.TabControlExt2.Controls.Add(Me.TabPageExt1)
         Me.TabControlExt2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TabControlExt2.ImageLocation = New System.Drawing.Point(4, 6)
-        If BELMEVEL.Data.SmartListDataSet.GetSmartList("TabControlExt2") Is Nothing Then
+        If SmartListDataSet.GetSmartList("TabControlExt2") Is Nothing Then
             Me.TabControlExt2.Location = New System.Drawing.Point(0, 0)
         End If
         Me.TabControlExt2.Name = "TabControlExt2"
@@ -185,7 +185,7 @@ Partial Class DlgCRStockAgeing
         'TabPageExt1
         '
         Me.TabPageExt1.Controls.Add(Me.TabControlExt3)
-        If BELMEVEL.Data.SmartListDataSet.GetSmartList("TabPageExt1") Is Nothing Then
+        If SmartListDataSet.GetSmartList("TabPageExt1") Is Nothing Then
             Me.TabPageExt1.Location = New System.Drawing.Point(1, 23)
         End If
         Me.TabPageExt1.Name = "TabPageExt1"
@@ -198,7 +198,7 @@ Partial Class DlgCRStockAgeing
         '
         Me.TabControlExt3.Controls.Add(Me.TabPageExt2)
         Me.TabControlExt3.Dock = System.Windows.Forms.DockStyle.Fill
-        If BELMEVEL.Data.SmartListDataSet.GetSmartList("TabControlExt3") Is Nothing Then
+        If SmartListDataSet.GetSmartList("TabControlExt3") Is Nothing Then
             Me.TabControlExt3.Location = New System.Drawing.Point(0, 0)
         End If
         Me.TabControlExt3.Name = "TabControlExt3"
@@ -243,7 +243,7 @@ Partial Class DlgCRStockAgeing
         '
         'cmdCancel
         '
-        If BELMEVEL.Data.SmartListDataSet.GetSmartList("cmdCancel") Is Nothing Then
+        If SmartListDataSet.GetSmartList("cmdCancel") Is Nothing Then
             Me.cmdCancel.Location = New System.Drawing.Point(322, 244)
         End If
         Me.cmdCancel.Name = "cmdCancel"
@@ -253,7 +253,7 @@ Partial Class DlgCRStockAgeing
         '
         'cmdOK
         '
-        If BELMEVEL.Data.SmartListDataSet.GetSmartList("cmdOK") Is Nothing Then
+        If SmartListDataSet.GetSmartList("cmdOK") Is Nothing Then
             Me.cmdOK.Location = New System.Drawing.Point(254, 244)
         End If
         Me.cmdOK.Name = "cmdOK"
@@ -263,7 +263,7 @@ Partial Class DlgCRStockAgeing
         '
         'cboShowGraphByValues
         '
-        If BELMEVEL.Data.SmartListDataSet.GetSmartList("cboShowGraphByValues") Is Nothing Then
+        If SmartListDataSet.GetSmartList("cboShowGraphByValues") Is Nothing Then
             Me.cboShowGraphByValues.Location = New System.Drawing.Point(216, 213)
         End If
         Me.cboShowGraphByValues.Name = "cboShowGraphByValues"
@@ -274,7 +274,7 @@ Partial Class DlgCRStockAgeing
         '
         'cboShowGraph
         '
-        If BELMEVEL.Data.SmartListDataSet.GetSmartList("cboShowGraph") Is Nothing Then
+        If SmartListDataSet.GetSmartList("cboShowGraph") Is Nothing Then
             Me.cboShowGraph.Location = New System.Drawing.Point(8, 213)
         End If
         Me.cboShowGraph.Name = "cboShowGraph"
@@ -285,7 +285,7 @@ Partial Class DlgCRStockAgeing
         '
         'cboAppName
         '
-        If BELMEVEL.Data.SmartListDataSet.GetSmartList("cboAppName") Is Nothing Then
+        If SmartListDataSet.GetSmartList("cboAppName") Is Nothing Then
             Me.cboAppName.Location = New System.Drawing.Point(96, 80)
         End If
         Me.cboAppName.Name = "cboAppName"
@@ -296,7 +296,7 @@ Partial Class DlgCRStockAgeing
         '
         'chkAvgDet
         '
-        If BELMEVEL.Data.SmartListDataSet.GetSmartList("chkAvgDet") Is Nothing Then
+        If SmartListDataSet.GetSmartList("chkAvgDet") Is Nothing Then
             Me.chkAvgDet.Location = New System.Drawing.Point(443, 32)
         End If
         Me.chkAvgDet.Name = "chkAvgDet"
@@ -306,7 +306,7 @@ Partial Class DlgCRStockAgeing
         '
         'chkHighLow
         '
-        If BELMEVEL.Data.SmartListDataSet.GetSmartList("chkHighLow") Is Nothing Then
+        If SmartListDataSet.GetSmartList("chkHighLow") Is Nothing Then
             Me.chkHighLow.Location = New System.Drawing.Point(443, 45)
         End If
         Me.chkHighLow.Name = "chkHighLow"
@@ -316,7 +316,7 @@ Partial Class DlgCRStockAgeing
         '
         'cboGroups
         '
-        If BELMEVEL.Data.SmartListDataSet.GetSmartList("cboGroups") Is Nothing Then
+        If SmartListDataSet.GetSmartList("cboGroups") Is Nothing Then
             Me.cboGroups.Location = New System.Drawing.Point(96, 112)
         End If
         Me.cboGroups.Name = "cboGroups"
@@ -328,7 +328,7 @@ Partial Class DlgCRStockAgeing
         'Label4
         '
         Me.Label4.AutoSize = True
-        If BELMEVEL.Data.SmartListDataSet.GetSmartList("Label4") Is Nothing Then
+        If SmartListDataSet.GetSmartList("Label4") Is Nothing Then
             Me.Label4.Location = New System.Drawing.Point(8, 144)
         End If
         Me.Label4.Name = "Label4"
@@ -340,7 +340,7 @@ Partial Class DlgCRStockAgeing
         'lblAgeingStyle
         '
         Me.lblAgeingStyle.AutoSize = True
-        If BELMEVEL.Data.SmartListDataSet.GetSmartList("lblAgeingStyle") Is Nothing Then
+        If SmartListDataSet.GetSmartList("lblAgeingStyle") Is Nothing Then
             Me.lblAgeingStyle.Location = New System.Drawing.Point(8, 16)
         End If
         Me.lblAgeingStyle.Name = "lblAgeingStyle"
@@ -352,7 +352,7 @@ Partial Class DlgCRStockAgeing
         'lblIncludeAmount
         '
         lblIncludeAmount.AutoSize = True
-        If BELMEVEL.Data.SmartListDataSet.GetSmartList("lblIncludeAmount") Is Nothing Then
+        If SmartListDataSet.GetSmartList("lblIncludeAmount") Is Nothing Then
             lblIncludeAmount.Location = New System.Drawing.Point(191, 16)
         End If
         lblIncludeAmount.Name = "lblIncludeAmount"
@@ -364,7 +364,7 @@ Partial Class DlgCRStockAgeing
         'lblAgeingCategories
         '
         lblAgeingCategories.AutoSize = True
-        If BELMEVEL.Data.SmartListDataSet.GetSmartList("lblAgeingCategories") Is Nothing Then
+        If SmartListDataSet.GetSmartList("lblAgeingCategories") Is Nothing Then
             lblAgeingCategories.Location = New System.Drawing.Point(9, 32)
         End If
         lblAgeingCategories.Name = "lblAgeingCategories"
@@ -374,7 +374,7 @@ Partial Class DlgCRStockAgeing
         '
         'cboAgeingStyle
         '
-        If BELMEVEL.Data.SmartListDataSet.GetSmartList("cboAgeingStyle") Is Nothing Then
+        If SmartListDataSet.GetSmartList("cboAgeingStyle") Is Nothing Then
             Me.cboAgeingStyle.Location = New System.Drawing.Point(96, 16)
         End If
         Me.cboAgeingStyle.Name = "cboAgeingStyle"
@@ -386,7 +386,7 @@ Partial Class DlgCRStockAgeing
         '
         'chkShowExpired
         '
-        If BELMEVEL.Data.SmartListDataSet.GetSmartList("chkShowExpired") Is Nothing Then
+        If SmartListDataSet.GetSmartList("chkShowExpired") Is Nothing Then
             Me.chkShowExpired.Location = New System.Drawing.Point(443, 16)
         End If
         Me.chkShowExpired.Name = "chkShowExpired"
@@ -396,7 +396,7 @@ Partial Class DlgCRStockAgeing
         '
         'chkShowAmount
         '
-        If BELMEVEL.Data.SmartListDataSet.GetSmartList("chkShowAmount") Is Nothing Then
+        If SmartListDataSet.GetSmartList("chkShowAmount") Is Nothing Then
             Me.chkShowAmount.Location = New System.Drawing.Point(200, 32)
         End If
         Me.chkShowAmount.Name = "chkShowAmount"
@@ -410,7 +410,7 @@ Partial Class DlgCRStockAgeing
         Me.grd.AllowExtendedPasteMode = True
         Me.grd.alternatingRowColor = System.Drawing.Color.FromArgb(CType(CType(241, Byte), Integer), CType(CType(245, Byte), Integer), CType(CType(251, Byte), Integer))
         Me.grd.BackColor = System.Drawing.Color.FromArgb(CType(CType(232, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(247, Byte), Integer))
-        If BELMEVEL.Data.SmartListDataSet.GetSmartList("grd") Is Nothing Then
+        If SmartListDataSet.GetSmartList("grd") Is Nothing Then
             Me.grd.Location = New System.Drawing.Point(8, 47)
         End If
         Me.grd.Name = "grd"

@@ -15,7 +15,7 @@ Imports BELMEVEL.ColorScheme
 
     End Sub
 
-    Private DisplayOptions As ParamFBT
+    Public DisplayOptions As ParamFBT
     Private data As Reports.Collection.FBT.VoucherData
 
 
