@@ -233,10 +233,10 @@ Imports BELMEVEL.Reports.Collection.BalanceSheet
         'Find each row, recurse if necessary
         For Each pRow In pRows
 
-            If pRow.Rows.Count > 0 Then
+            If pRow.WorkingCapitalRows.Count > 0 Then
 
                 'Drop through the routine
-                MergeRows(pRow.Rows)
+                MergeRows(pRow.WorkingCapitalRows)
 
             End If
 

@@ -90,5 +90,9 @@ namespace BELMEVEL.Reports.Collection.BalanceSheet
 
             return s.ToString();
         }
+    
+        /// <summary>Whether the group shows its percentage / budget.</summary>
+        public bool ShowPercent { get; set; }
+        public bool ShowBudget { get; set; }
     }
 }

@@ -14,5 +14,13 @@ namespace BELMEVEL.Reports.Collection.BalanceSheet {
             });
             return s.ToString();
         }
+    
+        /// <summary>Adds a column group holding a total and returns it.</summary>
+        public ColGroup Add(string id, decimal total, bool showPercent, bool showBudget = false)
+        {
+            ColGroup col = new ColGroup { ID = id, Value = total, ShowPercent = showPercent, ShowBudget = showBudget };
+            Add(col);
+            return col;
+        }
     }
 }

@@ -14,5 +14,14 @@ namespace BELMEVEL.Reports.Collection.BalanceSheet {
             });
             return s.ToString();
         }
+    
+        /// <summary>The rows whose Name is name; all rows when name is empty.</summary>
+        public WorkingCapitalRowCollection GetRowsByDescription(string name)
+        {
+            WorkingCapitalRowCollection found = new WorkingCapitalRowCollection();
+            foreach (IWorkingCapitalRow r in this)
+                if (string.IsNullOrEmpty(name) || ((WorkingCapitalRow)r).Name == name) found.Add(r);
+            return found;
+        }
     }
 }

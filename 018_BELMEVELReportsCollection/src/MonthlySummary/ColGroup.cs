@@ -34,5 +34,10 @@ namespace BELMEVEL.Reports.Collection.MonthlySummary
         {
             return base.ToString();
         }
+    
+        /// <summary>The group's figure: its closing amount.</summary>
+        public decimal Value { get { return Closing; } set { Closing = value; } }
+        /// <summary>Whether the group shows its percentage.</summary>
+        public bool ShowPercent { get; set; }
     }
 }

@@ -18,5 +18,13 @@ namespace BELMEVEL.Reports.Collection.MonthlySummary
             if (s.Length > 0) s.Remove(s.Length - 1, 1);
             return s.ToString();
         }
+    
+        /// <summary>Adds a column group holding a total (its closing figure) and returns it.</summary>
+        public ColGroup Add(string columnID, decimal total, bool showPercent)
+        {
+            ColGroup col = new ColGroup { ColumnID = columnID, Closing = total, ShowPercent = showPercent };
+            Add(col);
+            return col;
+        }
     }
 }

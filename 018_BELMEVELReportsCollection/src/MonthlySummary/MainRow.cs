@@ -311,6 +311,16 @@ namespace BELMEVEL.Reports.Collection.MonthlySummary
             // Prints the collections through their own ToString, so nested rows appear inline.
             return "MonthlySummary[" + mMonthlyRows + ", " + mCols + "]";
         }
+    
+        /// <summary>Whether the rows are sorted by caption when merged.</summary>
+        public bool AutoSort { get; set; }
+        /// <summary>The IDs of the column groups, in order.</summary>
+        public string[] GetColumnIDs()
+        {
+            string[] ids = new string[mCols == null ? 0 : mCols.Count];
+            for (int i = 0; i < ids.Length; i++) ids[i] = ((MainRowColGroup)mCols[i]).ColumnID;
+            return ids;
+        }
     }    
 
 }

@@ -194,5 +194,8 @@ namespace BELMEVEL.Reports.Collection.MonthlySummary
         {
             return "MONTHLY_SUMMARY";
         }
-	}
+	
+        /// <summary>Whether the group shows its percentage.</summary>
+        public bool ShowPercent { get; set; }
+    }
 }

@@ -13,5 +13,13 @@ namespace BELMEVEL.Reports.Collection.MonthlySummary
         {
             return base.ToString();
         }
+    
+        /// <summary>Adds a column group holding a total (its closing total) and returns it.</summary>
+        public MainRowColGroup Add(string columnID, decimal total, bool showPercent)
+        {
+            MainRowColGroup col = new MainRowColGroup { ColumnID = columnID, ClosingTotal = total, ShowPercent = showPercent };
+            Add(col);
+            return col;
+        }
     }
 }

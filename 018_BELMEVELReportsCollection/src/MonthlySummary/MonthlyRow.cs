@@ -98,5 +98,19 @@ namespace BELMEVEL.Reports.Collection.MonthlySummary
             return fieldString;
         }
         #endregion
+    
+        #region Merge API
+        /// <summary>The row's caption (its Particulars).</summary>
+        public string Description { get { return Particulars; } set { Particulars = value; } }
+        /// <summary>The row's child rows.</summary>
+        public MonthlyRowCollection Rows { get; set; } = new MonthlyRowCollection();
+        /// <summary>The row's figures of column group index, made on first use.</summary>
+        public ColGroup ColByGroup(int index)
+        {
+            if (mCols == null) mCols = new ColGroupCollection();
+            while (mCols.Count <= index) mCols.Add(new ColGroup());
+            return (ColGroup)mCols[index];
+        }
+        #endregion
     }
 }

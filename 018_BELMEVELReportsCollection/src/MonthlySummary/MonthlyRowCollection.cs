@@ -60,6 +60,23 @@ namespace BELMEVEL.Reports.Collection.MonthlySummary
 
         }
         #endregion
+    
+        /// <summary>Adds a row (caption, column group, side, heading attribute, expandable, figure) and returns it.</summary>
+        public MonthlyRow Add(string description = "", int positionGroup = 0, bool bShowInLeftColumn = true, string attribute = null,
+                              bool expandable = false, decimal value = 0m)
+        {
+            MonthlyRow row = new MonthlyRow();
+            row.Description = description;
+            row.ColByGroup(0).Value = value;
+            Add(row);
+            return row;
+        }
+
+        /// <summary>The last row: the grand total row of a report.</summary>
+        public MonthlyRow LastTotal()
+        {
+            return Count == 0 ? null : (MonthlyRow)this[Count - 1];
+        }
     }
 
 }

@@ -56,6 +56,15 @@ namespace BELMEVEL.Reports.Collection.ExciseMfg.AnnexureVForJobParty
                 set { this.mItemRows = value; }
             }
         #endregion
+        #region Report options
+        /// <summary>The options the report was asked with (a ParamRG23_A_PartII of the reports).</summary>
+        public object DisplayOptions { get; set; }
+        /// <summary>Readies the data for its rows: gives it an empty ItemRows when it has none.</summary>
+        public void positionData()
+        {
+            if (mItemRows == null) mItemRows = new RowCollection();
+        }
+        #endregion
         #region Base Members
         /// <summary>
         /// Returns the party name, which is null until it is set.
