@@ -13,6 +13,9 @@ Imports BELMEVEL.UI.Utilities
 Partial Public Class DlgCRStockAgeing
     Implements BELMEVEL.IReportCustomizeDialog
 
+    ''' <summary>Text of an option grid cell left at its default (blanked when the periods are saved).</summary>
+    Private Const cUIOptionsDef As String = GridExtensions.DataEntryGrid.UIOptionsDefault
+
     ''' <summary>
     ''' The prop argument is not stored here. DisplayOptions stays Nothing until UpdateControls is
     ''' called.

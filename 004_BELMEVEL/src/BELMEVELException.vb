@@ -80,6 +80,17 @@ Public NotInheritable Class BELMEVELException : Inherits ApplicationException
 
     End Sub
 
+    ''' <summary>Kinds of input errors a dialog reports with its own text.</summary>
+    Public Enum ErrorType
+        INVALID_FORMAT
+    End Enum
+
+    ''' <summary>An input error of the kind given, with the text to show (kept as ErrorString and Message).</summary>
+    Public Sub New(ByVal errorKind As ErrorType, ByVal errorString As String)
+        MyBase.New(errorString)
+        mErrorString = errorString
+    End Sub
+
     ''' <summary>An exception named by its error text (e.g. "ReservedNameViolated"), kept as ErrorString and Message.</summary>
     Public Sub New(ByVal errorString As String)
         MyBase.New(errorString)

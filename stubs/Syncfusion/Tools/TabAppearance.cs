@@ -3,6 +3,6 @@ namespace Syncfusion.Windows.Forms.Tools
 {
     public enum TabAppearance
     {
-        Default, OfficeXP, Office2007
+        Default, OfficeXP, Office2007, StandardShort
     }
 }

@@ -14,6 +14,7 @@ namespace Syncfusion.Windows.Forms.Tools
         public TabPairCollection TabPairs { get { return tabPairs; } }
 
         public Color ActiveSeparatorColor { get; set; }
+        public Office2010ColorScheme Office2010ColorScheme { get; set; }
         public new TabAppearance Appearance { get; set; }
         public Image BackImage { get; set; }
         public Size BeforeTouchSize { get; set; }

@@ -19,6 +19,8 @@ namespace Syncfusion.Windows.Forms.Tools
         public Color ImageTransparentColor { get; set; }
         public bool ShowCloseButton { get; set; }
         public bool ShowToolTip { get; set; }
+        /// <summary>The tab's tooltip text (stored).</summary>
+        public string ToolTip { get; set; }
         public Size TabItemSize { get; set; }
         public bool TabPageAutoScroll { get; set; }
         public bool ThemesEnabled { get; set; }
