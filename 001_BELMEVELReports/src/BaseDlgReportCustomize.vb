@@ -146,7 +146,7 @@ Public Class BaseDlgReportCustomize
         LayoutBase()
     End Sub
 
-    Public Sub New(ByVal bFontTab As Boolean, ByVal bChartTab As Boolean, ByVal bDateTab As Boolean, ByVal eTab As eTabIndex, ByVal iUserTabIndex As Integer, Optional ByVal selectControl As Object = Nothing, Optional ByVal bShowAppearanceOfName As Boolean = False)
+    Public Sub New(ByVal bFontTab As Boolean, ByVal bChartTab As Boolean, ByVal bDateTab As Boolean, Optional ByVal eTab As eTabIndex = eTabIndex.DateTab, Optional ByVal iUserTabIndex As Integer = 0, Optional ByVal selectControl As Object = Nothing, Optional ByVal bShowAppearanceOfName As Boolean = False)
         Me.bFontTab = bFontTab
         Me.bChartTab = bChartTab
         Me.bDateTab = bDateTab

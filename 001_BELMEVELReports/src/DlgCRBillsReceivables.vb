@@ -6,6 +6,9 @@ Imports GridExtensions
 <Serializable()> Public Class DlgCRBillsReceivables
     Implements IReportCustomizeDialog
 
+    ''' <summary>Reads and clears the ageing periods grid.</summary>
+    Private m_ObjControlFunctions As New ControlFunctions
+
     Public DisplayOptions As ParamBillsReceivables
     Dim sWindowID As String
 

@@ -13,4 +13,12 @@ Public Module ReportCaptions
     Public Const mlstrRefNo As String = "Ref. No."
     Public Const mlstrTotalDays As String = "Days"
     Public Const mlstrNature As String = "Nature"
+
+    ''' <summary>The heading of the column named key (the key itself when it has no other heading).</summary>
+    Public Function getColumnHeader(ByVal key As String) As String
+        Select Case key
+            Case "Days" : Return mlstrTotalDays
+            Case Else : Return key
+        End Select
+    End Function
 End Module
