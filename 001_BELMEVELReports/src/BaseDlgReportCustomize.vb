@@ -194,6 +194,14 @@ Public Class BaseDlgReportCustomize
         End Get
     End Property
 
+    ''' <summary>The dialog's caption with its access key marked (stored).</summary>
+    Public Property CustomText As String
+
+    ''' <summary>The dialog's caption.</summary>
+    Protected Function GetWindowText() As String
+        Return Me.Text
+    End Function
+
     ''' <summary>Texts show as designed: the program has one language.</summary>
     Protected Sub TranslateMyGUI()
     End Sub

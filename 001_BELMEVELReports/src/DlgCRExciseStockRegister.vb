@@ -62,7 +62,7 @@ Public Class DlgCRExciseStockRegister
         With cboStockItem
             ' Tables(0) requires FillDataSet to return at least one table. The combo's value is
             ' StockItemID and its text is ItemName.
-            .DataSource = DataLayer.DB.FillDataSet(sSql).Tables(0)
+            .DataSource = TPLUSPLUS.DB.FillDataSet(sSql).Tables(0)
             .ValueMember = "StockItemID"
             .DisplayMember = "ItemName"
         End With

@@ -42,7 +42,7 @@ Public Class DlgCRLedgerInterest
     Public Sub UpdateControls(ByVal prop As Object) Implements BELMEVEL.IReportCustomizeDialog.UpdateControls
         ' Only replaces the options object; the combo is not refreshed. A prop of another type
         ' makes CType throw.
-        Me.DisplayOptions = CType(prop, BELMEVEL.ParamLedgerInterest)
+        Me.DisplayOptions = CType(prop, ParamLedgerInterest)
     End Sub
     Public Sub UpdateReportParameters() Implements BELMEVEL.IReportCustomizeDialog.UpdateReportParameters
 

@@ -53,7 +53,7 @@ Public Class DlgCRLedgerMonthlySummary
   End Function
 
   Public Sub UpdateControls(ByVal prop As Object) Implements BELMEVEL.IReportCustomizeDialog.UpdateControls
-    Me.DisplayOptions = CType(prop, BELMEVEL.ParamLedgerMonthlySummary)
+    Me.DisplayOptions = CType(prop, ParamLedgerMonthlySummary)
   End Sub
   Public Sub UpdateReportParameters() Implements BELMEVEL.IReportCustomizeDialog.UpdateReportParameters
 

@@ -57,7 +57,7 @@ Public Class DlgCRLedgerPaymentPerformance
   End Function
 
   Public Sub UpdateControls(ByVal prop As Object) Implements BELMEVEL.IReportCustomizeDialog.UpdateControls
-    Me.DisplayOptions = CType(prop, BELMEVEL.ParamLedgerPaymentPerformance)
+    Me.DisplayOptions = CType(prop, ParamLedgerPaymentPerformance)
   End Sub
   Public Sub UpdateReportParameters() Implements BELMEVEL.IReportCustomizeDialog.UpdateReportParameters
     ' There is no empty check here, so a blank ComboValue is stored as the ledger name.

@@ -8,6 +8,8 @@ Imports DevExpress.XtraReports.UI
 <System.Serializable()> _
 Public Class DlgCRMfgJrnComparision
     Implements IReportCustomizeDialog
+    ''' <summary>Looks up the item's name by its ID.</summary>
+    Private objDataAccess As New DataAccess
 
     Public DisplayOptions As ParamMfgJrnlComparision
     Dim sWindowID As String

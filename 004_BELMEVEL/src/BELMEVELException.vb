@@ -80,6 +80,13 @@ Public NotInheritable Class BELMEVELException : Inherits ApplicationException
 
     End Sub
 
+    ''' <summary>An error with the text to show (kept as ErrorString and Message) and the part it comes from (Source).</summary>
+    Public Sub New(ByVal errorString As String, ByVal source As String)
+        MyBase.New(errorString)
+        mErrorString = errorString
+        Me.Source = source
+    End Sub
+
     ''' <summary>Kinds of input errors a dialog reports with its own text.</summary>
     Public Enum ErrorType
         INVALID_FORMAT

@@ -39,6 +39,20 @@ Public Class DataAccess
         End Try
     End Function
 
+    ''' <summary>The nameColumn of the table's row whose idColumn is id ("" when there is none).</summary>
+    Public Function GetDataName(ByVal id As Object, ByVal table As String, ByVal nameColumn As String, ByVal idColumn As String) As String
+        AddParam("@id", id)
+        Using cmd As SqlClient.SqlCommand = NewCommand("SELECT [" & nameColumn & "] FROM [" & table & "] WHERE [" & idColumn & "] = @id", CommandType.Text)
+            Try
+                Dim value As Object = cmd.ExecuteScalar()
+                If value Is Nothing OrElse IsDBNull(value) Then Return ""
+                Return CStr(value)
+            Finally
+                cmd.Connection.Close()
+            End Try
+        End Using
+    End Function
+
     ''' <summary>
     ''' The rows a stored procedure returns; the reader owns its connection like GetDataReader's.
     ''' </summary>
