@@ -135,6 +135,15 @@ Imports BELMEVEL.UI.Controls
 
 #Region " Fill Controls "
 
+    ''' <summary>Fills the dialog's lists: ledgers, groups, sorting and cost centres.</summary>
+    Private Sub FillCombos()
+        FillLedgerCombo()
+        FillGroupCombo()
+        FillSortingCombo()
+        FillCostCenterNew()
+        FillComboVoucherEntries()
+    End Sub
+
     Private Sub FillLedgerCombo()
 
         ' On failure the error is shown and the method returns, so dtLedger stays empty and has no

@@ -7,4 +7,13 @@ Public Module ReportConstants
     Public Const TEXT_NONE As String = "None"
     Public Const Value_Unspecified As Integer = -1
     Public Const CONST_All As Integer = -1
+    ''' <summary>The text of the "none" entry of an option list.</summary>
+    Public Const sNone_Default_Text As String = TEXT_NONE
+    ''' <summary>Returned for a query that gave no record.</summary>
+    Public Const CONST_QUERY_HAS_NO_RECORD As Integer = 0
+    ''' <summary>Fields of one record of a flat cost allocation array: kind, name, ID.</summary>
+    Public Const CONST_DATARECORDCATEGORYBOUND As Integer = 3
+    ''' <summary>The kind of a cost centre record (a cost category's is CONST_Cost_Category).</summary>
+    Public Const CONST_Cost_Center As String = "Cost Centre"
+    Public Const CONST_Cost_Category As String = "Cost Category"
 End Module
