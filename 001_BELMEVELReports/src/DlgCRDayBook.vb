@@ -240,7 +240,7 @@ Imports BELMEVEL.UI.Controls
                     ' using field 1 and field 2.
                     If (ColStore(iLoopVar) = CONST_Cost_Center) Then
 
-                        Dim ColHolder As Array
+                        Dim ColHolder() As Object
 
                         ReDim ColHolder(CONST_DATARECORDCATEGORYBOUND - 1)
 

@@ -17,6 +17,8 @@ Partial Class DlgCROrderDetails
     Private WithEvents chkClearedSalesOrders As Landevel.UI.XpCheckBox
     Private WithEvents chkDetailedView As Landevel.UI.XpCheckBox
     Private WithEvents chkOutStandingSalesOrder As Landevel.UI.XpCheckBox
+    Friend WithEvents dtpFrom As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpTo As System.Windows.Forms.DateTimePicker
 #End Region
 
 #Region " Windows Form Designer generated code "
@@ -30,6 +32,12 @@ Partial Class DlgCROrderDetails
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.TabControlExt2 = New Syncfusion.Windows.Forms.Tools.TabControlAdv()
         Me.TabPageExt1 = New Syncfusion.Windows.Forms.Tools.TabPageAdv()
+        Me.dtpTo = New System.Windows.Forms.DateTimePicker
+        Me.dtpTo.Name = "dtpTo"
+        Me.TabPageExt1.Controls.Add(Me.dtpTo)
+        Me.dtpFrom = New System.Windows.Forms.DateTimePicker
+        Me.dtpFrom.Name = "dtpFrom"
+        Me.TabPageExt1.Controls.Add(Me.dtpFrom)
         Me.cboLedgerName = New BELMEVEL.UI.Controls.AutoCompleteCombo()
         Me.cboStockItem = New BELMEVEL.UI.Controls.AutoCompleteCombo()
         Me.lblLedgerName = New System.Windows.Forms.Label()

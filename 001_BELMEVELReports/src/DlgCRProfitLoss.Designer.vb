@@ -24,10 +24,19 @@ Partial Public Class DlgCRProfitLoss
 	Private WithEvents chkVertical As Landevel.UI.XpCheckBox
 	Private WithEvents chkDetailed As Landevel.UI.XpCheckBox
 	Private WithEvents chkIncomeExp As Landevel.UI.XpCheckBox
+	Friend WithEvents lblAppearanceOfStkItem As System.Windows.Forms.Label
+	Friend WithEvents cboAppearanceOfStkItem As BELMEVEL.UI.Controls.AutoCompleteCombo
 
 	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
 		Me.TabControlExt2 = New Syncfusion.Windows.Forms.Tools.TabControlAdv
 		Me.TabPageExt1 = New Syncfusion.Windows.Forms.Tools.TabPageAdv
+		Me.cboAppearanceOfStkItem = New BELMEVEL.UI.Controls.AutoCompleteCombo
+		Me.cboAppearanceOfStkItem.Name = "cboAppearanceOfStkItem"
+		Me.TabPageExt1.Controls.Add(Me.cboAppearanceOfStkItem)
+		Me.lblAppearanceOfStkItem = New System.Windows.Forms.Label
+		Me.lblAppearanceOfStkItem.Name = "lblAppearanceOfStkItem"
+		Me.lblAppearanceOfStkItem.Text = "Appearance of Stock Item"
+		Me.TabPageExt1.Controls.Add(Me.lblAppearanceOfStkItem)
 		Me.chkGross = New Landevel.UI.XpCheckBox
 		Me.chkPercent = New Landevel.UI.XpCheckBox
 		Me.chkVertical = New Landevel.UI.XpCheckBox
