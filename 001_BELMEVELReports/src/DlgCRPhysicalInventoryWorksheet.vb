@@ -23,6 +23,8 @@ Imports WCLcs.clsGrid
 #Region "variables - General"
 	Public DisplayOptions As ParamStockSummary
 	Private sWindowID As String
+	''' <summary>The stock groups the group list offers.</summary>
+	Private Const GroupQuery As String = "SELECT StockGroupID AS GroupID, Name FROM StockGroup ORDER BY Name"
 #End Region
 
 #Region "Update Controls - Interface Implementation"
