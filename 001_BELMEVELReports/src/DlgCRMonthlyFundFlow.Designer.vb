@@ -11,6 +11,8 @@ Partial Class DlgCRMonthlyFundFlow
     Friend WithEvents cboPeriodicity As AutoCompleteCombo
     Private WithEvents chkAverage As XpCheckBox
     Private WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cboLedgerGroup As BELMEVEL.UI.Controls.AutoCompleteCombo
+    Friend WithEvents cboBankLedger As BELMEVEL.UI.Controls.AutoCompleteCombo
 #End Region
 
 #Region " Windows Form Designer generated code "
@@ -25,6 +27,12 @@ Partial Class DlgCRMonthlyFundFlow
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(DlgCRMonthlyFundFlow))
         Me.TabControlExt2 = New Syncfusion.Windows.Forms.Tools.TabControlAdv()
         Me.TabPageExt1 = New Syncfusion.Windows.Forms.Tools.TabPageAdv()
+        Me.cboBankLedger = New BELMEVEL.UI.Controls.AutoCompleteCombo
+        Me.cboBankLedger.Name = "cboBankLedger"
+        Me.TabPageExt1.Controls.Add(Me.cboBankLedger)
+        Me.cboLedgerGroup = New BELMEVEL.UI.Controls.AutoCompleteCombo
+        Me.cboLedgerGroup.Name = "cboLedgerGroup"
+        Me.TabPageExt1.Controls.Add(Me.cboLedgerGroup)
         Me.cboPeriodicity = New BELMEVEL.UI.Controls.AutoCompleteCombo()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.chkAverage = New Landevel.UI.XpCheckBox()
