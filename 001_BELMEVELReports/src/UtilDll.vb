@@ -9,11 +9,10 @@ Public NotInheritable Class UtilDll
     End Function
 
     ''' <summary>Lists the table's rows (its view's order): the second column shown, the first the value.</summary>
-    Public Shared Function FillComboWithDatatable(ByVal combo As ComboBox, ByVal table As DataTable) As Boolean
+    Public Shared Sub FillComboWithDatatable(ByVal combo As ComboBox, ByVal table As DataTable)
         combo.DataSource = Nothing
         combo.DisplayMember = table.Columns(Math.Min(1, table.Columns.Count - 1)).ColumnName
         combo.ValueMember = table.Columns(0).ColumnName
         combo.DataSource = table.DefaultView
-        Return True
-    End Function
+    End Sub
 End Class

@@ -33,10 +33,13 @@ namespace DevExpress.XtraPrinting
         }
 
         /// <summary>The page (Letter, hundredths of an inch) the preview shows.</summary>
-        internal Rectangle PageBounds
+        public Rectangle PageBounds
         {
             get { return new Rectangle(0, 0, 850, 1100); }
         }
+
+        /// <summary>Whether printing shows its progress dialog (stored).</summary>
+        public bool ShowPrintStatusDialog { get; set; } = true;
 
         public PrintDocument Document
         {

@@ -22,6 +22,8 @@ namespace DevExpress.XtraReports.UI
         public List<XRControlStyle> StyleSheet { get; } = new List<XRControlStyle>();
         public Watermark Watermark { get; } = new Watermark();
         public Margins Margins { get; set; } = new Margins(100, 100, 100, 100);
+        /// <summary>Whether the report may be published (exported/e-mailed); stored.</summary>
+        public bool CanPublish { get; set; }
         public int PageWidth { get; set; }
         public int PageHeight { get; set; }
         public PaperKind PaperKind { get; set; }
