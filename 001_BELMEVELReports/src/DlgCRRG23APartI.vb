@@ -12,6 +12,14 @@ Public Class DlgCRRG23APartI
     End Sub
 
     Public DisplayOptions As Reports.ParamRG23_A_PartI
+    ''' <summary>The company database the item list is read from.</summary>
+    Private ReadOnly Property DB As String
+        Get
+            Return GetDatabase()
+        End Get
+    End Property
+    ''' <summary>Gives the text of a list left without an item.</summary>
+    Private ReadOnly ctlReportCustomize1 As New ctlReportCustomize
 
     Function GetObjectToSerialize() As Object Implements BELMEVEL.IReportCustomizeDialog.GetObjectToSerialize
         Return DisplayOptions.Clone
