@@ -231,6 +231,11 @@ Public Class BaseDlgReportCustomize
         UpdateDialogBoxControls(options)
     End Sub
 
+    ''' <summary>Reads the controls back into the options the dialog edits (those on the given tab).</summary>
+    Protected Sub UpdateMemberVariables(ByVal tab As Control)
+        If prop IsNot Nothing Then GetControlValues(prop)
+    End Sub
+
     ''' <summary>Reads the base tabs' controls back into the options.</summary>
     Protected Sub UpdateCommonReportProperties(ByVal options As Object)
         GetControlValues(options)

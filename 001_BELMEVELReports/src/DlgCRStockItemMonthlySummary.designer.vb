@@ -23,6 +23,28 @@ Partial Class DlgCRStockItemMonthlySummary
         Me.Label4 = New System.Windows.Forms.Label
         Me.TabControlExt2 = New Syncfusion.Windows.Forms.Tools.TabControlAdv
         Me.TabPageExt1 = New Syncfusion.Windows.Forms.Tools.TabPageAdv
+        Me.pnlFormat = New System.Windows.Forms.Panel
+        Me.pnlFormat.Name = "pnlFormat"
+        Me.TabPageExt1.Controls.Add(Me.pnlFormat)
+        Me.rdGrossSales = New System.Windows.Forms.RadioButton
+        Me.rdGrossSales.Name = "rdGrossSales"
+        Me.rdGrossSales.Text = "Gross Sales"
+        Me.TabPageExt1.Controls.Add(Me.rdGrossSales)
+        Me.radFinancial = New BELMEVEL.UI.Controls.AutoCompleteCombo
+        Me.radFinancial.Name = "radFinancial"
+        Me.TabPageExt1.Controls.Add(Me.radFinancial)
+        Me.cboBatchViewMethod = New BELMEVEL.UI.Controls.AutoCompleteCombo
+        Me.cboBatchViewMethod.Name = "cboBatchViewMethod"
+        Me.TabPageExt1.Controls.Add(Me.cboBatchViewMethod)
+        Me.cboRegions = New BELMEVEL.UI.Controls.AutoCompleteCombo
+        Me.cboRegions.Name = "cboRegions"
+        Me.TabPageExt1.Controls.Add(Me.cboRegions)
+        Me.cboBusinessUnit = New BELMEVEL.UI.Controls.AutoCompleteCombo
+        Me.cboBusinessUnit.Name = "cboBusinessUnit"
+        Me.TabPageExt1.Controls.Add(Me.cboBusinessUnit)
+        Me.cboSBU = New BELMEVEL.UI.Controls.AutoCompleteCombo
+        Me.cboSBU.Name = "cboSBU"
+        Me.TabPageExt1.Controls.Add(Me.cboSBU)
         Me.chkShowUnit2 = New Landevel.UI.XpCheckBox
         Me.chkShowUnit3 = New Landevel.UI.XpCheckBox
         Me.lblUnits = New System.Windows.Forms.Label
@@ -66,6 +88,9 @@ Partial Class DlgCRStockItemMonthlySummary
         '
         'GridTab
         '
+        Me.pnlDateRange = New System.Windows.Forms.Panel
+        Me.pnlDateRange.Name = "pnlDateRange"
+        Me.GridTab.Controls.Add(Me.pnlDateRange)
         Me.GridTab.Controls.Add(Me.TabControlExt2)
         Me.GridTab.Controls.SetChildIndex(Me.pnlDateRange, 0)
         Me.GridTab.Controls.SetChildIndex(Me.TabControlExt2, 0)
@@ -564,4 +589,12 @@ Partial Class DlgCRStockItemMonthlySummary
     Public WithEvents cboBatch As BELMEVEL.UI.Controls.AutoCompleteCombo
     Public WithEvents lblBatchName As System.Windows.Forms.Label
     Friend WithEvents cboValuation As BELMEVEL.UI.Controls.AutoCompleteCombo
+    Friend WithEvents cboSBU As BELMEVEL.UI.Controls.AutoCompleteCombo
+    Friend WithEvents cboBusinessUnit As BELMEVEL.UI.Controls.AutoCompleteCombo
+    Friend WithEvents cboRegions As BELMEVEL.UI.Controls.AutoCompleteCombo
+    Friend WithEvents cboBatchViewMethod As BELMEVEL.UI.Controls.AutoCompleteCombo
+    Friend WithEvents radFinancial As BELMEVEL.UI.Controls.AutoCompleteCombo
+    Friend WithEvents rdGrossSales As System.Windows.Forms.RadioButton
+    Friend WithEvents pnlFormat As System.Windows.Forms.Panel
+    Friend WithEvents pnlDateRange As System.Windows.Forms.Panel
 End Class

@@ -71,6 +71,45 @@ Imports System.Data.OleDb
 
 #Region "Private Code Layer"
 
+    ''' <summary>Lists the regions the stock items can be narrowed to; the company keeps none, so the list stays empty.</summary>
+    Private Sub FillRegionCombo()
+        cboRegions.Items.Clear()
+    End Sub
+
+    ''' <summary>Fills the period-by choice (financial or calendar year) and selects the financial year.</summary>
+    Private Sub LoadSelectionBoxesItems()
+        Dim periodBy As New KeyedList
+        periodBy.Add(0, "Financial Year")
+        periodBy.Add(1, "Calendar Year")
+        FillCombo(radFinancial, periodBy, True)
+        radFinancial.SelectedIndex = 0
+    End Sub
+
+    ''' <summary>Lists the unit of the chosen item (of every item when none is chosen): key the unit ID, text its symbol.</summary>
+    Private Sub FillUnitsCombo(ByVal combo As ComboBox, ByVal stockItemIDs As String)
+        Dim sql As String = "SELECT DISTINCT u.iUnitOfMeasureID, u.sSymbol FROM tblUnitOfMeasurements u INNER JOIN tblStockItem s ON s.UnitID = u.iUnitOfMeasureID"
+        Dim table As DataTable
+        If IsNumeric(stockItemIDs) Then
+            table = cDBMisc.GetDataTableSQL(sql & " WHERE s.ID = @p0", CInt(stockItemIDs))
+        Else
+            table = cDBMisc.GetDataTableSQL(sql)
+        End If
+        Dim units As New KeyedList
+        For Each row As DataRow In table.Rows
+            units.Add(row(0), row(1))
+        Next
+        FillCombo(combo, units, True)
+    End Sub
+
+    ''' <summary>Lists every batch name the vouchers hold (the report shows all batches of the item).</summary>
+    Private Sub FillAllBatchCombo(ByVal combo As ComboBox, ByVal stockItemIDs As String)
+        Dim batches As New KeyedList
+        For Each row As DataRow In cDBMisc.GetDataTableSQL("SELECT DISTINCT BatchName FROM BatchAllocations WHERE BatchName IS NOT NULL ORDER BY BatchName").Rows
+            batches.Add(row(0), row(0))
+        Next
+        FillCombo(combo, batches, True)
+    End Sub
+
     Private Sub FillStockItemCombo()
         ' The region list is filled first, then the SBU and business unit selections filter the
         ' stock items.
