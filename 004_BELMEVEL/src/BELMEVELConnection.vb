@@ -17,6 +17,9 @@ Public Class BELMEVELConnection
         End Get
     End Property
 
+    ''' <summary>Whether serial numbers are kept per stock item (the serial number reports then list an item's numbers).</summary>
+    Public Shared Property BperStockItem As Boolean = True
+
     ''' <summary>The rows of a query on the open company's database.</summary>
     Public Shared Function SQLExecuteDataTable(ByVal sql As String) As DataTable
         Return New DBMisc().GetDataTableSQL(sql)
