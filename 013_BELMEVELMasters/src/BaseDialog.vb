@@ -20,6 +20,13 @@ Public Class BaseDialog
         Return False
     End Function
 
+    ''' <summary>
+    ''' Called after a master opened from the dialog is saved; the base hook is empty, so
+    ''' overrides need not call MyBase.
+    ''' </summary>
+    Protected Overridable Sub AfterMasterSave2(ByVal e As MasterSaveEventArgs)
+    End Sub
+
     Private Sub BaseDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
