@@ -87,7 +87,7 @@ Public Class Voucher
     Public Voucher_SourceView As IVoucherView
     Public Voucher_SourceID As Integer
 
-    Protected ID As Integer
+    Public ID As Integer
     Private Alter_ID As String
     Private strAlteredBy As String
     Private strCreatedBy As String
