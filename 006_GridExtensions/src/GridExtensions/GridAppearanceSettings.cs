@@ -1,8 +1,17 @@
 namespace GridExtensions
 {
-    /// <summary>Print and scroll settings of a report grid (MyGridControl.Appearance); stored.</summary>
+    /// <summary>Print and scroll settings of a report grid (MyGridControl.Appearance), and the
+    /// look of a data entry grid (DataEntryGrid.Appearance; a screen may assign just a border
+    /// appearance); stored.</summary>
     public class GridAppearanceSettings
     {
+        public Syncfusion.Windows.Forms.BorderAppearance BorderAppearance { get; set; }
+
+        public static implicit operator GridAppearanceSettings(Syncfusion.Windows.Forms.BorderAppearance value)
+        {
+            return new GridAppearanceSettings { BorderAppearance = value };
+        }
+
         public bool AllowPrintRowRange { get; set; }
         public bool AutoScroll { get; set; }
         public bool PrintWithBestFit { get; set; }
