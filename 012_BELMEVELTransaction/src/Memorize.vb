@@ -139,6 +139,22 @@ Public Class Memorize
 	Public Sub Dispose()
 	End Sub
 
+	Private Function GetData(ByVal ID As Integer) As DataTable
+		Return New MemorizeDAL().GetData(ID)
+	End Function
+
+	Private Function InsertData(ByVal DocumentName As String, ByVal RemindMe As Boolean, ByVal HowOften As String, ByVal StartDate As Date) As Boolean
+		Return New MemorizeDAL().Insert(DocumentName, RemindMe, HowOften, StartDate)
+	End Function
+
+	Private Function UpdateData(ByVal ID As Integer, ByVal DocumentName As String, ByVal RemindMe As Boolean, ByVal HowOften As String, ByVal StartDate As Date) As Boolean
+		Return New MemorizeDAL().Save(ID, DocumentName, RemindMe, HowOften, StartDate)
+	End Function
+
+	Private Function DeleteData(ByVal ID As Integer) As Boolean
+		Return New MemorizeDAL().Delete(ID)
+	End Function
+
 
 #End Region
 

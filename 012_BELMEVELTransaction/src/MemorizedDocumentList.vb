@@ -141,7 +141,7 @@ Public Class MemorizedDocumentList
 			If CDate(r.Item("StartDate")) < MemorizeDate Then
 				gridRow.DefaultCellStyle.BackColor = Color.LightSteelBlue
 			End If
-			gridRow.Cells(4).Value = CDate(r.Item("StartDate")).ToString(Common.DateFormat)
+			gridRow.Cells(4).Value = CDate(r.Item("StartDate")).ToString(Library.Style.DateFormat)
 			gridRow.Cells(5).Value = r.Item("StartDate").ToString
 
 		Next

@@ -39,6 +39,10 @@ Namespace GridLinkLabel
         Private ShowCurrencyDetails As Boolean
         Private cellRect As Rectangle
 
+        Public Sub New(ByVal grid As GridControlBase, ByVal cellModel As GridCellModelBase)
+            MyBase.New(grid, cellModel)
+        End Sub
+
         ''' <summary>
         ''' Draws the value of the cell
         ''' </summary>

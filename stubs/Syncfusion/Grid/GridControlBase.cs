@@ -142,6 +142,12 @@ namespace Syncfusion.Windows.Forms.Grid
             }
         }
 
+        /// <summary>How far the grid is scrolled to the right, in pixels: the widths of the shown columns left of LeftColIndex.</summary>
+        public int HScrollPixelPos
+        {
+            get { int x = 0; for (int c = 1; c < leftCol; c++) if (!Cols.IsHidden(c)) x += ColWidths[c]; return x; }
+        }
+
         protected virtual void OnTopRowChanged(GridRowColIndexChangedEventArgs e) { if (TopRowChanged != null) TopRowChanged(this, e); TopRowIndexChanged?.Invoke(this, e); }
         protected virtual void OnLeftColChanged(GridRowColIndexChangedEventArgs e) { if (LeftColChanged != null) LeftColChanged(this, e); }
 
