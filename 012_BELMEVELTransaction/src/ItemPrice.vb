@@ -12,6 +12,8 @@ Public Class ItemPrice
     Dim LedgerCode As Integer
     Dim Rate, Discount As Decimal
     Dim mSmartMessage As String
+    ''' <summary>The voucher being entered, left out of the last-voucher rates (0 for a new voucher).</summary>
+    Public MainVoucherId As Integer
     Sub New(ByVal _ItemCode As Integer, ByVal _dtVoucherDate As Date, ByVal _PriceLevelId As Integer, ByVal _dQty As Decimal, Optional ByVal _ledgerCode As Integer = 0)
         ItemCode = _ItemCode
         dtVoucherDate = _dtVoucherDate
