@@ -6,14 +6,62 @@ Imports BELMEVEL.DAL
 
 Partial Friend Class frmAttachments
 
+    ''' <summary>The dialog's OK and Cancel buttons (the designer places them).</summary>
+    Friend WithEvents btn_OK As New Button With {.Name = "btn_OK", .Text = "OK", .Size = New Size(88, 23), .TabIndex = 1}
+    Friend WithEvents btn_Cancel As New Button With {.Name = "btn_Cancel", .Text = "Cancel", .Size = New Size(88, 23), .DialogResult = DialogResult.Cancel}
+
+    ''' <summary>The screen that opened the dialog: its RecordCount is the number of attachments it holds.</summary>
+    Public Shadows Property ParentForm() As Object
+
+    ''' <summary>The document whose attachments are edited (its Attachments list).</summary>
+    Public Property DraderelDoc() As Object
+
+    ''' <summary>The grid's texts as loaded, to tell whether the user changed anything.</summary>
+    Private mOriginal As New List(Of String)
+
 
     Public Sub New()
         MyBase.New()
 
         'This call is required by the Windows Form Designer.
         InitializeComponent()
+        Controls.AddRange(New Control() {btn_OK, btn_Cancel})
 
     End Sub
+
+    Private Sub btn_OK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_OK.Click
+        Close()
+    End Sub
+
+    Private Function GridTexts() As List(Of String)
+        Dim texts As New List(Of String)
+        For r As Integer = 1 To grd.RowCount
+            For c As Integer = 1 To grd.ColCount
+                texts.Add(grd.Item(r, c).Text)
+            Next
+        Next
+        Return texts
+    End Function
+
+    Private Sub RecordOriginal()
+        mOriginal = GridTexts()
+    End Sub
+
+    ''' <summary>
+    ''' Unchanged grids close at once; otherwise the user is asked whether to keep the changes: Yes
+    ''' keeps them when the grid is valid, No drops them, Cancel keeps the dialog open.
+    ''' </summary>
+    Private Function SaveChanges() As Boolean
+        If GridTexts().SequenceEqual(mOriginal) Then Return True
+        Select Case MessageBox.Show("Save the changes to the attachments?", Text, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
+            Case DialogResult.Yes
+                Return ValidGRD()
+            Case DialogResult.No
+                Return True
+            Case Else
+                Return False
+        End Select
+    End Function
 
     Private Sub grd_PushButtonClick(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.Grid.GridCellPushButtonClickEventArgs) Handles grd.PushButtonClick
         Dim rowIndex As Integer = e.Inner.RowIndex

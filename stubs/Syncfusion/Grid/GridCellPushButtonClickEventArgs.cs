@@ -5,5 +5,8 @@ namespace Syncfusion.Windows.Forms.Grid
     public class GridCellPushButtonClickEventArgs : GridCellEventArgs
     {
         public GridCellPushButtonClickEventArgs(int rowIndex, int colIndex) : base(rowIndex, colIndex) { }
+
+        /// <summary>The clicked cell's arguments (these).</summary>
+        public GridCellPushButtonClickEventArgs Inner { get { return this; } }
     }
 }

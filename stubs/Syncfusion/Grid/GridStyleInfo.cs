@@ -50,6 +50,10 @@ namespace Syncfusion.Windows.Forms.Grid
         }
         public Type CellValueType { get; set; }
         public string CellType { get; set; }
+        /// <summary>The control that edits a text cell (stored).</summary>
+        public GridTextControlType ControlType { get; set; }
+        /// <summary>The cell's model (stored).</summary>
+        public GridCellModelBase CellModel { get; set; }
         public string Format { get; set; }
         public object Tag { get; set; }
         public bool Enabled { get; set; } = true;
