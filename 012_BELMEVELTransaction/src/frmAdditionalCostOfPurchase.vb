@@ -17,6 +17,90 @@ Public Class frmAdditionalCostOfPurchase
     Private sWID As String
     Private drMultiplier As Integer
     Private voucher As DRADEREL.GeneralVoucher
+    Private gVoucherType As EnumVoucherType
+    Private mState As belmevel_Transaction_Enumerations.ENUM_STATE
+    Private mSkinApplied As Boolean
+
+    ''' <summary>The loaded voucher's ID.</summary>
+    Private ReadOnly Property ID() As Integer
+        Get
+            Return VouchersID
+        End Get
+    End Property
+
+    ''' <summary>The text in the user's language; no translations are installed, so the text itself.</summary>
+    Private Function Le(ByVal text As String) As String
+        Return text
+    End Function
+
+    ''' <summary>Puts the captions in the user's language.</summary>
+    Private Sub SetLanguage()
+        Me.Text = Le(Me.Text)
+    End Sub
+
+    ''' <summary>The screen's colour skin (looks only; stored).</summary>
+    Private Sub ApplyDevexSkin(ByVal bApply As Boolean, ByVal voucherType As EnumVoucherType)
+        mSkinApplied = bApply
+    End Sub
+
+    ''' <summary>Fills the account, project, currency and appropriation lists and the grid, and shows the next voucher number.</summary>
+    Private Sub RefreshForm()
+        FillPaymentAccount()
+        FillAppropriate()
+        FillProject()
+        FillCurrency()
+        GridLoad()
+        DisplayNewVoucherNumber()
+    End Sub
+
+    ''' <summary>Shows the number the next voucher of this kind gets.</summary>
+    Private Sub ShowNewVoucherNumber()
+        Dim value As Object = New BELMEVEL.DBMisc().ExecuteQueryReturnField("SELECT COUNT(*) FROM Vouchers WHERE VoucherTypesID = @p0", CInt(gVoucherType))
+        Me.txtVoucherNo.Text = CStr(If(value Is Nothing OrElse IsDBNull(value), 0, CInt(value)) + 1)
+    End Sub
+
+    ''' <summary>Whether the entered voucher passes the form's checks, so it may be saved.</summary>
+    Private Function IsClearForTransaction() As Boolean
+        Return ValidateForm()
+    End Function
+
+    Private Function isvalidcntrls() As Boolean
+        Return ValidateForm()
+    End Function
+
+    Private Sub ChangeState(ByVal state As belmevel_Transaction_Enumerations.ENUM_STATE)
+        mState = state
+    End Sub
+
+    ''' <summary>Lets go of the voucher objects before the form closes.</summary>
+    Private Shadows Sub FormClosing()
+        voucher = Nothing
+        OldVoucher = Nothing
+    End Sub
+
+    ''' <summary>Remembers the tab page a date control belongs to (its settings are kept per tab).</summary>
+    Private Sub ConfigureDateControl(ByVal dateControl As Control, ByVal tabName As String)
+        dateControl.Tag = tabName
+    End Sub
+
+    ''' <summary>The cost grid: a particulars column and an amount column; the narration follows it.</summary>
+    Private Sub ConfigureGridCostGridColumn(ByVal grid As GridExtensions.DataEntryGrid, ByVal narration As Control)
+        grid.ColCount = 2
+        grid.SetText(0, 1, "Particulars")
+        grid.SetText(0, 2, "Amount")
+        narration.TabIndex = grid.TabIndex + 1
+    End Sub
+
+    Private Function GetLedgerDetails(ByVal LedgerID As Integer) As DataSet
+        Dim ds As New DataSet
+        ds.Tables.Add(New BELMEVEL.DBMisc().GetDataTableSQL("SELECT * FROM Ledger WHERE ID = @p0", LedgerID))
+        Return ds
+    End Function
+
+    ''' <summary>Red for a balance that should be shown in red, else the normal text colour.</summary>
+    Private Function GetBalanceDisplayColor(ByVal dAmount As Decimal, ByVal LedgerID As Integer) As Color
+        Return If(IsBalanceToBeShownInRed(dAmount, LedgerID), Color.Red, SystemColors.ControlText)
+    End Function
 
 #Region "Constructor"
     ''' <summary>

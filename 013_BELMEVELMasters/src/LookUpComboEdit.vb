@@ -16,6 +16,8 @@ Namespace Global.BELMEVEL.UI
         Public Property XDisplayMessage() As Boolean
         Public Property XIgnoreInvisibleColumns() As Boolean
         Public Property XMandatoryField() As String
+        ''' <summary>Which master list the combo looks up (a voucher screen's look-up kind; stored).</summary>
+        Public Property LookUpType() As Integer
 
         ''' <summary>The drop-down list; its focused row is the selected one.</summary>
         Public ReadOnly Property View() As Landevel.UI.XpLookUpView

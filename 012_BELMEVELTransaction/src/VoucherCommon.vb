@@ -1,0 +1,51 @@
+Namespace Global.BELMEVEL.Common
+    ''' <summary>
+    ''' Helpers the voucher screens call as Common.*: look-up lists for their combos (value in the
+    ''' first column, text in the second), the voucher behind a voucher number, deleting a voucher,
+    ''' and the Cr/Dr signs of a balance.
+    ''' </summary>
+    Public Module VoucherCommon
+        Public Const sCredit As String = "Cr"
+        Public Const sDebit As String = "Dr"
+
+        ''' <summary>The last day of next year: the filter date that leaves nothing out.</summary>
+        Public ReadOnly Property LAST_DAY_NEXT_YEAR() As Date
+            Get
+                Return New Date(Today.Year + 1, 12, 31)
+            End Get
+        End Property
+
+        ''' <summary>Binds the combo to the table: the first column is the value, the second the text.</summary>
+        Public Sub FillComboFromDT(ByVal combo As ComboBox, ByVal dt As DataTable)
+            combo.DataSource = Nothing
+            combo.ValueMember = dt.Columns(0).ColumnName
+            combo.DisplayMember = dt.Columns(If(dt.Columns.Count > 1, 1, 0)).ColumnName
+            combo.DataSource = dt
+        End Sub
+
+        Public Function GetLookup_ProductCategory() As DataTable
+            Return New DBMisc().GetDataTableSQL("SELECT * FROM Categories WHERE Symbol <> '_UNDEFINED'")
+        End Function
+
+        Public Function GetLookup_Project() As DataTable
+            Return New DBMisc().GetDataTableSQL("SELECT ProjectID, ProjectName FROM Project ORDER BY ProjectName")
+        End Function
+
+        Public Function GetLookupCurrency() As DataTable
+            Return New DBMisc().GetDataTableSQL("SELECT * FROM Currency")
+        End Function
+
+        ''' <summary>The VouchersID of the voucher of that type and number (0 when there is none).</summary>
+        Public Function GetIDByVoucherNo(ByVal voucherTypeID As Integer, ByVal voucherNo As String, ByVal action As String, ByVal formID As String) As Integer
+            Dim value As Object = New DBMisc().ExecuteQueryReturnField("SELECT VouchersID FROM Vouchers WHERE VoucherTypesID = @p0 AND VoucherNumber = @p1", voucherTypeID, voucherNo)
+            If value Is Nothing OrElse IsDBNull(value) Then Return 0
+            Return CInt(value)
+        End Function
+
+        ''' <summary>Deletes the voucher with that VouchersID.</summary>
+        Public Sub DeleteVoucher(ByVal voucherNo As String, ByVal source As String, ByVal vouchersID As Integer, ByVal formID As String, ByVal voucherType As BELMEVEL.Transaction.EnumVoucherType)
+            BELMEVEL.Transaction.Log.Log("Deleting voucher " & voucherNo & " (" & source & ")", BELMEVEL.Transaction.ELoglevel.LDEBUG)
+            Call New DBMisc().ExecSQLQuery("DELETE FROM Vouchers WHERE VouchersID = @p0", vouchersID)
+        End Sub
+    End Module
+End Namespace
