@@ -93,6 +93,14 @@ Public Class AccountsPrinting
     End Sub
 
 
+    Public Sub PrintVoucher(ByVal gridHeader As GridControl, ByVal gridDetails As GridControl, ByVal gridFooter As GridControl, ByVal options As VoucherPrintOptions) Implements IVoucherPrint.PrintVoucher
+        HeaderGrid = gridHeader
+        DetailsGrid = gridDetails
+        FooterGrid = gridFooter
+        settings = options
+        LoadData()
+    End Sub
+
     Public Sub LoadData() Implements IVoucherPrint.LoadData
         Exit Sub
 

@@ -28,12 +28,54 @@ Partial Public Class GridContainerNew : Implements IDisposable
     Private disposedValue As Boolean = False        ' To detect redundant calls
 
     Private hSVG, fSVG As String
+    ''' <summary>The printed voucher's type settings.</summary>
+    Private mvtDetails As VoucherTypeDetails
+
+    ''' <summary>
+    ''' The print definition's settings (margins in tenths of a millimetre, page size and its
+    ''' width and height, orientation, printer, the tags dot-matrix printing keeps), by name; a
+    ''' setting the definition lacks keeps its default (A4 portrait, no margins).
+    ''' </summary>
+    Private Function GetInvoiceParameters(ByVal printDefinitionDetailsID As Integer) As Hashtable
+        Dim parameters As New Hashtable(StringComparer.OrdinalIgnoreCase)
+        For Each pair As String() In New String()() {New String() {"leftmargin", "0"}, New String() {"rightmargin", "0"}, New String() {"topmargin", "0"}, New String() {"bottommargin", "0"}, New String() {"pagesize", ""}, New String() {"width", "2100"}, New String() {"height", "2970"}, New String() {"orientation", "portrait"}, New String() {"printer", ""}, New String() {"DosATags", ""}}
+            parameters(pair(0)) = pair(1)
+        Next
+        Dim dt As DataTable = New BELMEVEL.DBMisc().GetDataTableSQL("SELECT * FROM PrintDefinitionDetails WHERE ID = @p0", printDefinitionDetailsID)
+        If dt.Rows.Count > 0 Then
+            For Each col As DataColumn In dt.Columns
+                If Not IsDBNull(dt.Rows(0)(col)) Then parameters(col.ColumnName) = CStr(dt.Rows(0)(col))
+            Next
+        End If
+        Return parameters
+    End Function
+
+    ''' <summary>Gives the document the definition's paper and orientation.</summary>
+    Private Sub SetPageInfo()
+        PageSetup()
+        pd.Voucher_PageOrientation = If(CStr(mht("orientation")).ToLower() = "landscape", PageOrientation.Landscape, PageOrientation.Portrait)
+    End Sub
+
+    ''' <summary>Lays the filled header, details and footer grids out on the document, which prints them through its templates.</summary>
+    Private Sub ApplyInvoiceTemplates(ByVal doc As VoucherPrintDocument)
+        doc.Header = gridControl1
+        doc.Details = gridControl2
+        doc.Footer = gridControl3
+        doc.useTemplate = True
+    End Sub
+
+    ''' <summary>As ApplyInvoiceTemplates, for the template given (an extra copy's), which is marked as the one used.</summary>
+    Private Sub ApplyTemplates(ByVal info As TemplateInfo, ByVal doc As VoucherPrintDocument)
+        If info IsNot Nothing Then info.Selected = True
+        ApplyInvoiceTemplates(doc)
+    End Sub
 
 #Region " Public methods/proeprties "
     Sub New(ByVal printFactory As VoucherPrintFactory)
         InitializeComponent()
         iVoucherId = printFactory.PrintID
         Factory = printFactory
+        mvtDetails = If(printFactory.voucherTypeDetail, New VoucherTypeDetails)
         Options = printFactory.PrintOptions
         mht = GetInvoiceParameters(Factory.PrintDefinitionDetailsID)
 
@@ -604,6 +646,25 @@ Public Class VoucherPrintDocument
     Public mRepeatedRows As Integer
     Public mTemplateParameters As TemplateParameters
     Public voucherHeight As Single
+
+    ''' <summary>The page margins the voucher prints with.</summary>
+    Public Property Voucher_PageMargins() As Printing.Margins
+        Get
+            Return DefaultPageSettings.Margins
+        End Get
+        Set(ByVal value As Printing.Margins)
+            DefaultPageSettings.Margins = value
+        End Set
+    End Property
+
+    Public Property Voucher_PageOrientation() As PageOrientation
+        Get
+            Return If(DefaultPageSettings.Landscape, PageOrientation.Landscape, PageOrientation.Portrait)
+        End Get
+        Set(ByVal value As PageOrientation)
+            DefaultPageSettings.Landscape = (value = PageOrientation.Landscape)
+        End Set
+    End Property
 
     Public Event PaintHeader(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs, ByRef headerHeight As Single)
     Public Event PaintFooter(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs, ByRef footerHeight As Single)

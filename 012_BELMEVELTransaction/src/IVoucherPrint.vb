@@ -26,13 +26,23 @@ Public Structure PrintingInfo
     Public PaperSize As PaperSize
 End Structure
 ''' <summary>
-''' All three parts are plain strings; nothing here parses or checks them.
+''' All three parts are plain strings; nothing here parses or checks them. A template's settings
+''' are read by name (ti("Precision").Value); Selected marks the template a print used.
 ''' </summary>
-Public Structure TemplateInfo
+Public Class TemplateInfo
     Public mHeaderSVG As String
     Public mFooterSVG As String
     Public mBodyXML As String
-End Structure
+
+    Public ReadOnly Property TemplateSettings() As New TemplateSettings
+    Public Property Selected() As Boolean
+
+    Default Public ReadOnly Property Item(ByVal name As String) As TemplateSetting
+        Get
+            Return TemplateSettings(name)
+        End Get
+    End Property
+End Class
 ''' <summary>
 ''' Values are set explicitly, so keep them unchanged if they are ever stored or compared as
 ''' integers.
@@ -62,4 +72,6 @@ Public Interface IVoucherPrint
     Sub OnCustomTagPaint(ByVal sender As Object, ByVal node As XmlNode, ByVal g As Drawing.Graphics)
     Property PaintDetails() As Boolean
     Function GetValues() As Hashtable
+    ''' <summary>Fills the header, details and footer grids of the voucher for printing, with the options.</summary>
+    Sub PrintVoucher(ByVal gridHeader As Syncfusion.Windows.Forms.Grid.GridControl, ByVal gridDetails As Syncfusion.Windows.Forms.Grid.GridControl, ByVal gridFooter As Syncfusion.Windows.Forms.Grid.GridControl, ByVal options As VoucherPrintOptions)
 End Interface

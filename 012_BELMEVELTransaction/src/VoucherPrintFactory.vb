@@ -17,6 +17,28 @@ Public Class VoucherPrintFactory
 
     Private dtBankDetails As DataTable
     Public mTemplateParameters As TemplateParameters
+    ''' <summary>The print definition (page, margins, printer) the voucher prints with.</summary>
+    Public PrintDefinitionDetailsID As Integer
+    ''' <summary>The printed page as an SVG document.</summary>
+    Public ReadOnly PrintDocumentDom As New System.Xml.XmlDocument
+
+    ''' <summary>The voucher printed.</summary>
+    Public ReadOnly Property PrintID() As Integer
+        Get
+            Return VouchersID
+        End Get
+    End Property
+
+    Public ReadOnly Property PrintOptions() As VoucherPrintOptions
+        Get
+            Return config
+        End Get
+    End Property
+
+    ''' <summary>The voucher's print class: it prints through the templates and gives the page as text too.</summary>
+    Public Function CreateInstance() As IVoucherPrint
+        Return New TemplateToString With {.v = voucher}
+    End Function
 
     ''' <summary>
     ''' No constructor stores its arguments, so VouchersID, voucher and voucherTypeDetail keep their

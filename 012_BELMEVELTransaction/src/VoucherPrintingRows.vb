@@ -350,6 +350,21 @@ Public Class XmlTemplate
     End Function
 
     ''' <summary>
+    ''' Fills the voucher's values into the SVG: each element marked keyword="Name" gets the text of
+    ''' the voucher's property Name (elements whose name the voucher lacks are left as they are).
+    ''' </summary>
+    Private Function svgReplacement(ByVal svg As String) As String
+        If invoice Is Nothing OrElse String.IsNullOrEmpty(svg) Then Return svg
+        Dim page As New XmlDocument
+        page.LoadXml(svg)
+        For Each node As XmlElement In page.SelectNodes("//*[@keyword]")
+            Dim prop As Reflection.PropertyInfo = invoice.GetType().GetProperty(node.GetAttribute("keyword"), Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+            If prop IsNot Nothing AndAlso prop.GetIndexParameters().Length = 0 Then node.InnerText = CStr(If(prop.GetValue(invoice, Nothing), ""))
+        Next
+        Return page.OuterXml
+    End Function
+
+    ''' <summary>
     ''' Method used to set all the data and style properties from the template
     ''' </summary>
     ''' <remarks></remarks>
@@ -418,6 +433,10 @@ Public Class MultipleVoucherPrintFactory
 
     Private Function IsInvoice(ByVal VouchersID As Integer) As Boolean
 
+    End Function
+
+    Private Function GetTable(ByVal sql As String) As DataTable
+        Return New BELMEVEL.DBMisc().GetDataTableSQL(sql)
     End Function
 
 

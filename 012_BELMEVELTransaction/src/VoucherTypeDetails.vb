@@ -4,6 +4,11 @@
 ''' </summary>
 Public Class VoucherTypeDetails
     Public PreventDuplicates As Boolean
+    ''' <summary>Printing: quantities with decimals, zero amounts and quantities shown, the custom footer only on the last page.</summary>
+    Public AllowDecimal As Boolean
+    Public PrintZeroAmount As Boolean
+    Public PrintZeroQty As Boolean
+    Public ShowCustomFooterOnLastPage As Boolean
     Public NumberingType As BELMEVEL.eNumberingType
     Public Name As String
     Public Abbr As String

@@ -5,5 +5,11 @@ namespace Syncfusion.Windows.Forms.Grid
     public class GridControl : GridControlBase
     {
         public GridControl() { }
+
+        /// <summary>The SVG a print grid (the program's GridControlNew) renders its page to; stored.</summary>
+        public string ControlText { get; set; } = "";
+
+        /// <summary>Redraws the whole grid.</summary>
+        public void InvalidateGrid() { Invalidate(); }
     }
 }

@@ -1,0 +1,5 @@
+''' <summary>How a voucher page is printed.</summary>
+Public Enum PageOrientation
+    Portrait
+    Landscape
+End Enum
