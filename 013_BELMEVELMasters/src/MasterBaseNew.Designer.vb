@@ -47,6 +47,7 @@ Partial Class MasterBaseNew
         Me.pnlOuterSub = New System.Windows.Forms.Panel
         Me.pnlMasterName = New System.Windows.Forms.Panel
         Me.txtName = New System.Windows.Forms.TextBox
+        Me.cmbUnderView = New UI.Controls.AutoCompleteCombo
         Me.TableLayoutPanel = New System.Windows.Forms.TableLayoutPanel
         Me.bsiSave = New DevExpress.XtraBars.BarSubItem
         Me.MasterToolbar = New System.Windows.Forms.ToolStrip
@@ -60,7 +61,11 @@ Partial Class MasterBaseNew
         '
         'pnlMasterName
         '
+        Me.cmbUnderView.Location = New System.Drawing.Point(220, 4)
+        Me.cmbUnderView.Name = "cmbUnderView"
+        Me.cmbUnderView.Width = 200
         Me.pnlMasterName.Controls.Add(Me.txtName)
+        Me.pnlMasterName.Controls.Add(Me.cmbUnderView)
         Me.pnlMasterName.Dock = System.Windows.Forms.DockStyle.Top
         Me.pnlMasterName.Height = 28
         Me.pnlMasterName.Name = "pnlMasterName"

@@ -19,5 +19,15 @@ Namespace Global.BELMEVEL.UI.Controls
         Public Property CustomFormat() As String
         Public Property Culture() As Globalization.CultureInfo
         Public Property CueText() As String
+
+        ''' <summary>The date; Nothing (no date) shows the earliest date the editor allows.</summary>
+        Public Shadows Property Value() As Date
+            Get
+                Return MyBase.Value
+            End Get
+            Set(ByVal v As Date)
+                EditValue = v
+            End Set
+        End Property
     End Class
 End Namespace
