@@ -48,6 +48,20 @@ Public Class BaseReports
     ''' <summary>Whether the report is shown again after it is printed.</summary>
     Public ShowReportOnPrint As Boolean
 
+    ''' <summary>The font the report's grids are drawn in: the window's own font.</summary>
+    Protected ReadOnly Property AppearanceFont() As Font
+        Get
+            Return Font
+        End Get
+    End Property
+
+    ''' <summary>Stretches the report's grids to the width of what holds them after the window is resized.</summary>
+    Protected Sub ResizeControls()
+        For Each grid As GridControl In GetMultiGridControl()
+            grid.Width = grid.Parent.ClientSize.Width - grid.Left
+        Next
+    End Sub
+
     ''' <summary>Sets the window's height, given in twips (15 to a pixel).</summary>
     Protected Sub SetHeight(ByVal twips As Integer)
         Height = twips \ 15
