@@ -148,6 +148,20 @@ Public Class BaseReports
     Protected Overridable Sub DrillDown(ByVal rowIndex As Integer, ByVal colIndex As Integer)
     End Sub
 
+    ''' <summary>Opens the report the options are for (ParamX opens report X) over those options.</summary>
+    Protected Sub DrillDown(ByVal options As Object)
+        Call New ReportsFactory().ShowReport(options.GetType().Name.Substring(5), options)
+    End Sub
+
+    ''' <summary>Makes the window count as left (no longer active) when another window is activated.</summary>
+    Protected Sub SetHandler()
+        AddHandler Deactivate, AddressOf CallOnLeave
+    End Sub
+
+    ''' <summary>Puts the options' captions on the report's columns; a report with captions to map overrides it.</summary>
+    Protected Overridable Sub MapText()
+    End Sub
+
     ''' <summary>The report's period as printed above it.</summary>
     Protected Function GetDateRangeString(ByVal grid As Object, ByVal rs As Object) As String
         Return GetDateRange()

@@ -28,6 +28,13 @@ Public Class ParamDepreciation
         MyBase.Reset()
     End Sub
 
+    ''' <summary>The depreciation table (one row per ledger) for these options, built by DepreciationData.</summary>
+    Public Function GetData() As DataTable
+        Dim data As New DepreciationData
+        data.DisplayOptions = Me
+        Return CType(data.GetData(), DataTable)
+    End Function
+
     Public Property BeginDate As Date
     Public Property DateRange As Date
     Public Property LedgerID As String

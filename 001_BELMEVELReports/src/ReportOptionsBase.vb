@@ -178,6 +178,13 @@ Public Class ReportOptionsBase
 		Return list
 	End Function
 
+	''' <summary>The settings file the report's options were taken from (empty: the defaults).</summary>
+	Public Property FileName As String
+
+	Public Sub SetValue_Filename(ByVal fileName As String)
+		Me.FileName = fileName
+	End Sub
+
 	''' <summary>The settings an options dialog saves by control name (see CustomizeProperty); For Each walks them.</summary>
 	Public ReadOnly Property CustomProperties As New List(Of CustomizeProperty)
 

@@ -200,7 +200,7 @@ Partial Public Class frmDepreciation
 
         prm.LedgerID = grd.Item(rowIndex, colIndex).Tag
         prm.DateRange = DisplayOptions.DateRange
-        Me.DrillDown(prm)
+        MyBase.DrillDown(prm)
     End Sub
 
 #End Region

@@ -32,6 +32,14 @@ namespace DevExpress.XtraCharts
         public ChartTitle TitleTemplate { get; set; }
         public Legend Legend { get; } = new Legend();
 
+        public EmptyChartText EmptyChartText { get; } = new EmptyChartText();
+        /// <summary>The series as an array, as the designer saves them.</summary>
+        public Series[] SeriesSerializable
+        {
+            get { return Series.ToArray(); }
+            set { Series.Clear(); foreach (Series s in value) Series.Add(s); }
+        }
+
         public void BeginInit() { }
         public void EndInit() { Invalidate(); }
 

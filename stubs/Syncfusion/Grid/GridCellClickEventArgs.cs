@@ -9,6 +9,7 @@ namespace Syncfusion.Windows.Forms.Grid
     public class GridCellClickEventArgs : GridCellEventArgs
     {
         public GridCellClickEventArgs(int rowIndex, int colIndex, MouseEventArgs mouseEventArgs) : base(rowIndex, colIndex) { MouseEventArgs = mouseEventArgs; }
+        public GridCellClickEventArgs(int rowIndex, int colIndex) : this(rowIndex, colIndex, null) { }
         public MouseEventArgs MouseEventArgs { get; private set; }
     }
 }
