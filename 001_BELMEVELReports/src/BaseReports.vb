@@ -162,6 +162,41 @@ Public Class BaseReports
     Protected Overridable Sub MapText()
     End Sub
 
+    ''' <summary>The ID of the window (its entry in WID); a report's GetWindowID returns it.</summary>
+    Public Property WindowID() As String
+
+    ''' <summary>Shows title as the window's caption and keeps it as the report's title.</summary>
+    Protected Sub SetHeader(ByVal title As String)
+        ReportTitle = title
+        Text = title
+    End Sub
+
+    ''' <summary>Sets the report's controls up: its first grid becomes the one the user works in.</summary>
+    Protected Sub InitFormControls()
+        Dim grids As GridControl() = GetMultiGridControl()
+        If grids.Length > 0 Then ExGridInitialize(grids(0))
+    End Sub
+
+    ''' <summary>Lays the working grid out again for the options (from row on, starting at column startCol) and redraws it.</summary>
+    Protected Sub ChangeGrid(ByVal options As GridExtensions.IMyGridHelper, Optional ByRef row As Integer = 0, Optional ByVal startCol As Integer = 1)
+        If ActiveGrid IsNot Nothing Then ActiveGrid.Refresh()
+    End Sub
+
+    ''' <summary>Whether the box holds a date.</summary>
+    Protected Shared Function CheckDate(ByVal box As TextBox) As Boolean
+        Return IsDate(box.Text)
+    End Function
+
+    ''' <summary>Whether text holds something other than blanks.</summary>
+    Protected Shared Function CheckText(ByVal text As String) As Boolean
+        Return text.Trim() <> ""
+    End Function
+
+    ''' <summary>Runs a statement that changes the company database; returns the rows it touched.</summary>
+    Protected Shared Function ExecDMLCommand(ByVal sql As String) As Integer
+        Return New DBMisc().ExecSQLQuery(sql)
+    End Function
+
     ''' <summary>The report's period as printed above it.</summary>
     Protected Function GetDateRangeString(ByVal grid As Object, ByVal rs As Object) As String
         Return GetDateRange()

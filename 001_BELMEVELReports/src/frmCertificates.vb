@@ -332,6 +332,20 @@ End Class
         End Try
     End Sub
 
+    ''' <summary>Shows the options' signing person, designation, certificate number and issue date in the boxes.</summary>
+    Private Sub ParamToControl()
+        txtName.Text = DisplayOptions.SigningPerson
+        txtDesignation.Text = DisplayOptions.Designation
+        txtCertificateNo.Text = DisplayOptions.CertificateNo
+        If DisplayOptions.IssueDate <> Nothing Then txtCertificateIssueDate.Text = DisplayOptions.IssueDate.ToShortDateString()
+    End Sub
+
+    ''' <summary>Takes the signing person and designation typed in the boxes into the options.</summary>
+    Private Sub ControlToParam()
+        DisplayOptions.SigningPerson = txtName.Text
+        DisplayOptions.Designation = txtDesignation.Text
+    End Sub
+
     Private Sub txtCertificateIssueDate_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles txtCertificateIssueDate.Validating
         Dim Cancel As Boolean = eventArgs.Cancel
         ' Setting Cancel keeps focus in the box until CheckDate accepts the text.

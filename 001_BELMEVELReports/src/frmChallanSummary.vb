@@ -191,6 +191,20 @@ End Class
     Private Sub SetColWidthCS()
 
     End Sub
+    ''' <summary>Takes the window's options (the defaults when none were given) and fills the grid for them.</summary>
+    Private Sub GetFrmParam()
+        If DisplayOptions Is Nothing Then DisplayOptions = New ParamChallanSummary
+        SetParam(DisplayOptions)
+    End Sub
+
+    ''' <summary>The window has no option boxes besides the grid, so there is nothing to show.</summary>
+    Private Sub ParamToControl()
+    End Sub
+
+    ''' <summary>The window has no option boxes besides the grid, so there is nothing to take back.</summary>
+    Private Sub ControlToParam()
+    End Sub
+
     Public Sub SetParam(Optional ByVal fileName As String = "")
         Try
             If System.IO.File.Exists(fileName) Then
