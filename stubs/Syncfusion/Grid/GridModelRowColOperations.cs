@@ -27,6 +27,10 @@ namespace Syncfusion.Windows.Forms.Grid
         public int HideCount { get; set; }
         public bool Resizeable { get; set; }
 
+        /// <summary>Which rows head a group, and each row's outline level; stored.</summary>
+        public GridRowColValues<bool> IsGroupRow { get; } = new GridRowColValues<bool>();
+        public GridRowColValues<int> GroupLevel { get; } = new GridRowColValues<int>();
+
         public GridRowColInfo this[int index]
         {
             get
