@@ -84,6 +84,14 @@ Public Class BaseReports
         Return style
     End Function
 
+    ''' <summary>Shows again every row of the main grid that a collapsed (plus) row had hidden.</summary>
+    Protected Sub ExpandAll()
+        If gcBase Is Nothing Then Return
+        For r As Integer = 1 To gcBase.RowCount
+            gcBase.Model.Rows(r).Hidden = False
+        Next
+    End Sub
+
     ''' <summary>Lines the totals grid's columns up with the main grid's.</summary>
     Protected Sub FormatGrid()
         If gcBase Is Nothing OrElse gcGT Is Nothing Then Return

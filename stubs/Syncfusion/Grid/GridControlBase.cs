@@ -69,6 +69,11 @@ namespace Syncfusion.Windows.Forms.Grid
         // ---- model pass-through ----
         [Browsable(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
         public GridModel Model { get { return model; } }
+        /// <summary>The horizontal and vertical scroll bars' extra buttons (stored only).</summary>
+        [Browsable(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+        public ScrollBarCustomDraw GridHScrollBar { get; } = new ScrollBarCustomDraw();
+        [Browsable(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+        public ScrollBarCustomDraw GridVScrollBar { get; } = new ScrollBarCustomDraw();
         [Browsable(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
         public GridCurrentCell CurrentCell { get { return model.CurrentCell; } }
         [Browsable(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]

@@ -1,0 +1,33 @@
+''' <summary>
+''' The running program as the reports see it: its main window (handed in by the program, which
+''' lets report grids take the data-grid customization and switches its right-click menu), the
+''' open company's period and the user logged in.
+''' </summary>
+Public NotInheritable Class App
+    Private Sub New()
+    End Sub
+
+    ''' <summary>The program's main window; the program sets it when it opens.</summary>
+    Public Shared Property MainForm() As Object
+
+    ''' <summary>The first day of the period the reports cover.</summary>
+    Public Shared ReadOnly Property DTFrom() As Date
+        Get
+            Return gFromDate
+        End Get
+    End Property
+
+    ''' <summary>The last day of the period the reports cover.</summary>
+    Public Shared ReadOnly Property DTTo() As Date
+        Get
+            Return gToDate
+        End Get
+    End Property
+
+    ''' <summary>The name the user logged in with.</summary>
+    Public Shared ReadOnly Property LoginID() As String
+        Get
+            Return gUser.FullName
+        End Get
+    End Property
+End Class

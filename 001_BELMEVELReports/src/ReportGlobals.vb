@@ -1,0 +1,29 @@
+''' <summary>
+''' The state the classic reports share: the company database connection, whether the report
+''' options changed since the grid was built, the defaults the last report's options set (cost
+''' centre, currency, ledger and transaction filters), and the resource string lookup.
+''' </summary>
+Public Module ReportGlobals
+
+    ''' <summary>The ADO connection to the open company's database.</summary>
+    Public ReadOnly Property gMainConn() As ADODB.Connection
+        Get
+            Return BELMEVELConnection.belmevelDBconn
+        End Get
+    End Property
+
+    ''' <summary>True when the report options changed and the grid must be rebuilt.</summary>
+    Public Change As Boolean
+
+    Public gDefCostCenter As Object
+    Public gDefCurrency As Object
+    Public strLedgerXml As Object
+    Public strTransFilterXml As Object
+
+    ''' <summary>The string resource numbered id ("STR" &amp; id in the project's resources);
+    ''' Nothing when there is none.</summary>
+    Public Function ResString(ByVal id As Integer, Optional ByVal language As Integer = 0) As String
+        Return My.Resources.ResourceManager.GetString("STR" & id)
+    End Function
+
+End Module
