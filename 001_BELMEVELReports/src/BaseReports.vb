@@ -205,6 +205,9 @@ Public Class BaseReports
         Return New DBMisc().ExecSQLQuery(sql)
     End Function
 
+    ''' <summary>The filters put on the report's columns (column, condition, values).</summary>
+    Protected ReadOnly FilteredColumns As New ColumnFilterCollection
+
     ''' <summary>The report's period as printed above it.</summary>
     Protected Function GetDateRangeString(ByVal grid As Object, ByVal rs As Object) As String
         Return GetDateRange()

@@ -13,4 +13,5 @@ Public Module ReportCaptions
     Public Const mlstrRefNo As String = "Ref. No."
     Public Const mlstrTotalDays As String = "Days"
     Public Const mlstrNature As String = "Nature"
+    Public Const mstrCreditNoteOS As String = "Credit Note Outstanding"
 End Module

@@ -26,4 +26,31 @@ Public Module ReportGlobals
         Return My.Resources.ResourceManager.GetString("STR" & id)
     End Function
 
+    ''' <summary>The short name (symbol) of the company's base currency, shown in amount captions.</summary>
+    Public ReadOnly Property gCurrencyShortName() As String
+        Get
+            Return License.BaseCurrency
+        End Get
+    End Property
+
+    ''' <summary>The pattern the reports show dates in: the machine's short date pattern.</summary>
+    Public ReadOnly Property gDateFormat() As String
+        Get
+            Return Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern
+        End Get
+    End Property
+
+    ''' <summary>The number format of amounts in the currency currencyID: the base currency's symbol before the amount.</summary>
+    Public Function GetCurrencyFormat(ByVal currencyID As Integer) As String
+        Return gCurrencyShortName & " #,##0.00"
+    End Function
+
+    ''' <summary>The recordset a grid cell keeps in its Tag.</summary>
+    Public Function ConvertStringRecordSet(ByVal tag As Object) As ADODB.Recordset
+        Return CType(tag, ADODB.Recordset)
+    End Function
+
+    ''' <summary>The recordset the reports read a ledger's name through.</summary>
+    Public gRsetLedger As New ADODB.Recordset
+
 End Module

@@ -8,6 +8,8 @@ namespace Syncfusion.Windows.Forms.Grid
     public class GridCellModelBase
     {
         public GridCellModelBase(GridModel grid) { Model = grid; }
+        /// <summary>The display pattern of the cells of this model (a date pattern for date cells); stored.</summary>
+        public string Pattern { get; set; }
         public GridModel Model { get; private set; }
         public virtual GridCellRendererBase CreateRenderer(GridControlBase control) { return new GridCellRendererBase(control, this); }
     }

@@ -37,6 +37,11 @@ namespace Syncfusion.Windows.Forms.Grid
             set { (row ? model.RowHeights : model.ColWidths)[Index] = value; }
         }
 
+        /// <summary>The alignment of the row's (column's) text; stored.</summary>
+        public GridTextAlign TextAlign { get; set; }
+        /// <summary>The opposite of AllowEdit: true makes the cells read-only.</summary>
+        public bool ReadOnly { get { return !AllowEdit; } set { AllowEdit = !value; } }
+
         /// <summary>The data column the grid column shows (stored).</summary>
         public string DataMember { get; set; }
         /// <summary>False makes the column's cells read-only.</summary>
