@@ -146,7 +146,7 @@ Imports Syncfusion.Windows.Forms.Grid
             Customize()
 
             ' Fill Grid
-            FillRows(data.Rows)
+            FillRows(data.VoucherRows)
             PutGrandTotal(data)
         End With
 	End Sub
@@ -175,11 +175,11 @@ Imports Syncfusion.Windows.Forms.Grid
                 For Each row As Collection.FBT.VoucherRow In rows
 
                     rowIndex = rowIndex + 1
-                    If currLedger = row.LedgerName Then
+                    If currLedger = row.Particulars Then
 
                         .Item(rowIndex, ECOL.LedgerName).Text = ""
                     Else
-                        currLedger = row.LedgerName
+                        currLedger = row.Particulars
                         .Item(rowIndex, ECOL.LedgerName).Text = currLedger
                     End If
                     PutCurrencyFormat(grd.Item(rowIndex, ECOL.ExpenditureAmount)).CellValue = row.ExpenditureAmount
@@ -230,15 +230,15 @@ Imports Syncfusion.Windows.Forms.Grid
             .Item(0, ECOL.TotalTax).Font.Bold = True
 
 			rowIndex = 1
-            PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.ExpenditureAmount)).CellValue = data.ExpenditureAmount
-            PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.AmountRecovered)).CellValue = data.AmountRecovered
-            PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.NettExpenditure)).CellValue = data.NettExpenditure
-            PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.ValueOfFringe)).CellValue = data.ValueOfFringe
-            PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.FBT)).CellValue = data.FBT
+            PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.ExpenditureAmount)).CellValue = data.TotalExpenditureAmount
+            PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.AmountRecovered)).CellValue = data.TotalAmountRecovered
+            PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.NettExpenditure)).CellValue = data.TotalNettExpenditure
+            PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.ValueOfFringe)).CellValue = data.TotalValueOfFringe
+            PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.FBT)).CellValue = data.FringeBenifitTax
             PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.Surcharge)).CellValue = data.Surcharge
             PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.EducationCess)).CellValue = data.EducationCess
             PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.AddlEducationCess)).CellValue = data.AddlEducationCess
-            PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.TotalTax)).CellValue = data.TotalTax
+            PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.TotalTax)).CellValue = data.TotalTaxPayable
 
             .Refresh()
             .Redraw = True

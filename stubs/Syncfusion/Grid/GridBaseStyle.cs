@@ -7,6 +7,8 @@ namespace Syncfusion.Windows.Forms.Grid
         public GridBaseStyle() : this("") { }
         public GridBaseStyle(string name) { Name = name; StyleInfo = new GridStyleInfo(); }
         public string Name { get; set; }
+        /// <summary>The font of the style's cells.</summary>
+        public GridFontInfo Font { get { return StyleInfo.Font; } }
         public GridStyleInfo StyleInfo { get; private set; }
     }
 }

@@ -31,6 +31,11 @@ namespace Syncfusion.Windows.Forms.Grid
         public GridRowColValues<bool> IsGroupRow { get; } = new GridRowColValues<bool>();
         public GridRowColValues<int> GroupLevel { get; } = new GridRowColValues<int>();
 
+        /// <summary>Rows (columns) locked against change; stored.</summary>
+        public GridRowColValues<bool> Locked { get; } = new GridRowColValues<bool>();
+        /// <summary>The row heights (column widths), by number.</summary>
+        public GridModelRowColSizes Width { get { return rows ? model.RowHeights : model.ColWidths; } }
+
         public GridRowColInfo this[int index]
         {
             get

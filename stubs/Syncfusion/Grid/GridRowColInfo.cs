@@ -37,6 +37,8 @@ namespace Syncfusion.Windows.Forms.Grid
             set { (row ? model.RowHeights : model.ColWidths)[Index] = value; }
         }
 
+        /// <summary>The style of the whole row (column).</summary>
+        public GridRowColStyleInfo StyleInfo { get { return new GridRowColStyleInfo(model, row, Index); } }
         /// <summary>The alignment of the row's (column's) text; stored.</summary>
         public GridTextAlign TextAlign { get; set; }
         /// <summary>The opposite of AllowEdit: true makes the cells read-only.</summary>
