@@ -208,6 +208,10 @@ Public Class BaseReports
     ''' <summary>The filters put on the report's columns (column, condition, values).</summary>
     Protected ReadOnly FilteredColumns As New ColumnFilterCollection
 
+    ''' <summary>Whether the keys that jump to the grid's last (first) row may move there; set by the designers, stored.</summary>
+    Protected IsMoveLastRowAllowed As Boolean = True
+    Protected IsMoveFirstRowAllowed As Boolean = True
+
     ''' <summary>The report's period as printed above it.</summary>
     Protected Function GetDateRangeString(ByVal grid As Object, ByVal rs As Object) As String
         Return GetDateRange()

@@ -30,6 +30,8 @@ namespace Syncfusion.Windows.Forms.Grid
             return true;
         }
 
+        /// <summary>Leaves the grid with no current cell.</summary>
+        public void ResetCurrentCell() { MoveTo(-1, -1); }
         public void Activate() { if (Grid != null) Grid.MoveCurrentCell(RowIndex, ColIndex, true); }
         public void StartEdit() { if (Grid != null) Grid.BeginEdit(null); }
         /// <summary>Saves the text being edited into the cell and ends editing.</summary>

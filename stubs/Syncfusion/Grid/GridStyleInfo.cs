@@ -53,6 +53,9 @@ namespace Syncfusion.Windows.Forms.Grid
         public string Format { get; set; }
         public object Tag { get; set; }
         public bool Enabled { get; set; } = true;
+        /// <summary>Whether the cell's column (row) stays in view when the grid scrolls; stored.</summary>
+        public bool FrozenCol { get; set; }
+        public bool FrozenRow { get; set; }
         public bool ReadOnly { get; set; }
         public bool IsEmpty { get; set; } = true;
         public GridValueType TextType { get; set; }
