@@ -191,8 +191,8 @@ Imports CSLCommon.Interface
             If vrs.Item(i).DRCR = "Dr" Then
                 gcBase.Date(datarow, ECOL.VDate) = vrs.Item(i).VoucherDate
                 gcBase.Alpha(datarow, ECOL.PARTICULARS) = "To " & vrs.Item(i).LedgerName
-                gcBase.Alpha(datarow, ECOL.VType) = vrs.Item(i).VoucherShortCode
-                gcBase.Integer(datarow, ECOL.VoucherNo, GridAppearance.Regular) = vrs.Item(i).VoucherNumber
+                gcBase.Alpha(datarow, ECOL.VType) = vrs.Item(i).Abbr
+                gcBase.Integer(datarow, ECOL.VoucherNo, GridAppearance.Regular) = vrs.Item(i).VoucherNo
                 gcBase.Cells(datarow, ECOL.DrAmount).CellType = GridCellTypeName.StaticTextCurrency
                 gcBase.Date(datarow, ECOL.Bank_Date) = vrs.Item(i).BankDate
                 ' The form number joins three text and number pairs with no separator.
@@ -201,8 +201,8 @@ Imports CSLCommon.Interface
             Else
                 gcBase.Date(datarow, ECOL.VDate) = vrs.Item(i).VoucherDate
                 gcBase.Alpha(datarow, ECOL.PARTICULARS) = "By " & vrs.Item(i).LedgerName
-                gcBase.Alpha(datarow, ECOL.VType) = vrs.Item(i).VoucherShortCode
-                gcBase.Integer(datarow, ECOL.VoucherNo, GridAppearance.Regular) = vrs.Item(i).VoucherNumber
+                gcBase.Alpha(datarow, ECOL.VType) = vrs.Item(i).Abbr
+                gcBase.Integer(datarow, ECOL.VoucherNo, GridAppearance.Regular) = vrs.Item(i).VoucherNo
                 gcBase.Cells(datarow, ECOL.CrAmount).CellType = GridCellTypeName.StaticTextCurrency
                 gcBase.Cells(datarow, ECOL.Bank_Date).CellType = GridCellTypeName.StaticText
                 gcBase.Alpha(datarow, ECOL.FormNo) = vrs.Item(i).StringVch1 & vrs.Item(i).NumericVch1 & vrs.Item(i).StringVch2 & vrs.Item(i).NumericVch2 & vrs.Item(i).StringVch3 & vrs.Item(i).NumericVch3
@@ -334,11 +334,11 @@ Imports CSLCommon.Interface
     Private Sub GridControl1_CellDoubleClick(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.Grid.GridCellClickEventArgs) Handles gcBase.CellDoubleClick
         If gcBase.RowCount <> -1 Then
             If e.RowIndex > dStartrow - 1 Then
-                If (gcBase.Cols = 7) Then VchDetail(gcBase.Integer(e.RowIndex, ECOL.ID), gcBase.Alpha(e.RowIndex, ECOL.VType))
+                If (gcBase.Cols.Count = 7) Then VchDetail(gcBase.Integer(e.RowIndex, ECOL.ID), gcBase.Alpha(e.RowIndex, ECOL.VType))
             End If
 
             If e.RowIndex = gcBase.RowCount Then
-                If (gcBase.Cols = 7) Then VchDetail(gcBase.Integer(e.RowIndex - 1, ECOL.ID), gcBase.Alpha(e.RowIndex - 1, ECOL.VType))
+                If (gcBase.Cols.Count = 7) Then VchDetail(gcBase.Integer(e.RowIndex - 1, ECOL.ID), gcBase.Alpha(e.RowIndex - 1, ECOL.VType))
             End If
 
         End If

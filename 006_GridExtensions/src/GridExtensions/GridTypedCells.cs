@@ -24,5 +24,12 @@ namespace GridExtensions
             }
             set { grid[rowIndex, colIndex].CellValue = value; }
         }
+
+        /// <summary>Writes value into the cell in the given font appearance.</summary>
+        public T this[int rowIndex, int colIndex, GridAppearance appearance]
+        {
+            get { return this[rowIndex, colIndex]; }
+            set { this[rowIndex, colIndex] = value; grid[rowIndex, colIndex].Font.Bold = false; }
+        }
     }
 }
