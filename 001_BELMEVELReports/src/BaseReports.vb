@@ -212,6 +212,22 @@ Public Class BaseReports
     Protected IsMoveLastRowAllowed As Boolean = True
     Protected IsMoveFirstRowAllowed As Boolean = True
 
+    ''' <summary>The grid the user works in.</summary>
+    Protected Function GetCurrentGrid() As GridControl
+        Return ActiveGrid
+    End Function
+
+    ''' <summary>Shows another report window beside this one (in the same main window).</summary>
+    Protected Sub ShowForm(ByVal frm As Form)
+        frm.MdiParent = MdiParent
+        frm.Show()
+    End Sub
+
+    ''' <summary>Fits the report's grids to the window again.</summary>
+    Protected Sub ResizeReport()
+        ResizeControls()
+    End Sub
+
     ''' <summary>The report's period as printed above it.</summary>
     Protected Function GetDateRangeString(ByVal grid As Object, ByVal rs As Object) As String
         Return GetDateRange()

@@ -53,4 +53,12 @@ Public Module ReportGlobals
     ''' <summary>The recordset the reports read a ledger's name through.</summary>
     Public gRsetLedger As New ADODB.Recordset
 
+    ''' <summary>The height of a report grid's rows, in pixels.</summary>
+    Public Const ROW_HEIGHT As Integer = 18
+
+    ''' <summary>Shows the wait (or the default) cursor over the window.</summary>
+    Public Sub SetCursor(ByVal cursor As enumCursor, ByVal frm As Form)
+        frm.Cursor = If(cursor = enumCursor.wait, Cursors.WaitCursor, Cursors.Default)
+    End Sub
+
 End Module
