@@ -22,7 +22,7 @@ Imports DRADEREL
         Dim Outstanding As String = ""
 
         Dim v As DRADEREL.Voucher = DRADEREL.Voucher.GetVoucher(VouchersID)
-        Select Case v.VoucherTypesID
+        Select Case v.VoucherTypeID
             Case ClauseType.Sales_Delivery_Note, ClauseType.Purchase_Delivery_Note
                 With CType(v, DRADEREL.GeneralVoucher)
                     If Not BELMEVELVouchers.IsUsed(.TrackingNumber, v.VoucherTypeAbbrevation) = 0 Then
@@ -48,7 +48,7 @@ Imports DRADEREL
                 With CType(v, DRADEREL.GeneralVoucher)
                     If CType(.Items(0), Item).RefNumber IsNot Nothing Then
                         Dim bIsSalesOrder As Boolean
-                        bIsSalesOrder = (v.VoucherTypesID = ClauseType.Sales_Order)
+                        bIsSalesOrder = (v.VoucherTypeID = ClauseType.Sales_Order)
                         Dim sales As New BELMEVELVouchers.Sales(CType(.Items(0), Item).RefNumber, CType(.Items(0), Item).StockItemID)
                         Outstanding = SalePurchaseOrderOutstanding(sales.Vouchers.RefNo, sales.Items.Stockitemid, CType(.Items(0), Item).StockItemName, bIsSalesOrder)
                     End If
@@ -135,52 +135,52 @@ Imports DRADEREL
     End Function
 
     Public Function SalesOrderOutstandingInvoice(ByVal v As InvoiceVoucher) As StringBuilder
-        Return GetTransactionDetails(v.ID)
+        Return GetTransactionDetails(v.PrimaryKeyID)
     End Function
 
     Public Function SalesOrderOutstandingVoucher(ByVal g As GeneralVoucher) As StringBuilder
 
-        Return GetStockTransactionDetails(g.ID)
+        Return GetStockTransactionDetails(g.PrimaryKeyID)
     End Function
 
     Public Function PurchaseOrderOutstandingInvoice(ByVal v As InvoiceVoucher) As StringBuilder
-        Return GetTransactionDetails(v.ID)
+        Return GetTransactionDetails(v.PrimaryKeyID)
     End Function
 
     Public Function PurchaseOrderOutstandingVoucher(ByVal g As GeneralVoucher) As StringBuilder
 
-        Return GetStockTransactionDetails(g.ID)
+        Return GetStockTransactionDetails(g.PrimaryKeyID)
     End Function
 
     Public Function SalesBillPendingInvoice(ByVal v As InvoiceVoucher) As StringBuilder
 
-        Return GetTransactionDetails(v.ID)
+        Return GetTransactionDetails(v.PrimaryKeyID)
     End Function
 
     Public Function SalesBillPendingVoucher(ByVal g As GeneralVoucher) As StringBuilder
 
-        Return GetStockTransactionDetails(g.ID)
+        Return GetStockTransactionDetails(g.PrimaryKeyID)
     End Function
 
     Public Function PurchaseBillPendingInvoice(ByVal v As InvoiceVoucher) As StringBuilder
 
-        Return GetTransactionDetails(v.ID)
+        Return GetTransactionDetails(v.PrimaryKeyID)
     End Function
 
 
     Public Function PuchaseBillPendingVoucher(ByVal g As GeneralVoucher) As StringBuilder
 
-        Return GetStockTransactionDetails(g.ID)
+        Return GetStockTransactionDetails(g.PrimaryKeyID)
 
     End Function
 
     Public Function OutstandingInvoice(ByVal v As InvoiceVoucher) As StringBuilder
 
-        Return GetTransactionDetails(v.ID)
+        Return GetTransactionDetails(v.PrimaryKeyID)
     End Function
 
     Public Function OutstandingVoucher(ByVal g As GeneralVoucher) As StringBuilder
-        Return GetStockTransactionDetails(g.ID)
+        Return GetStockTransactionDetails(g.PrimaryKeyID)
 
     End Function
 

@@ -14,7 +14,7 @@ Imports DRADEREL
         Dim dt As New DataTable
 
         'based on the vouchers type fill the appropriate table
-        Select Case Voucher.VoucherTypesID
+        Select Case Voucher.VoucherTypeID
             Case ClauseType.Contra, ClauseType.Sales_Delivery_Note, ClauseType.Sales_Debit_Note, ClauseType.Purchase_Delivery_Note
                 GetGeneralDetails(Voucher, dt)
             Case ClauseType.Sales_Invoice, ClauseType.Sales_Receipt, ClauseType.Purchase_Invoice, ClauseType.Purchase_Receipt

@@ -79,6 +79,26 @@ Public Class NiniHelper
     Public Function GetConfig() As IConfig
         Return source.Configs(ConfigName)
     End Function
+    ''' <summary>The text stored under key in the section (Nothing when there is none).</summary>
+    Public Function Read(ByVal section As String, ByVal key As String) As String
+        Dim config As IConfig = source.Configs(section)
+        If config Is Nothing Then Return Nothing
+        Return config.Get(key)
+    End Function
+    ''' <summary>The whole number stored under key in the section (0 when none).</summary>
+    Public Function ReadInt32(ByVal section As String, ByVal key As String) As Integer
+        Return CInt(Val(Read(section, key)))
+    End Function
+    ''' <summary>Whether "True" is stored under key in the section.</summary>
+    Public Function ReadBoolean(ByVal section As String, ByVal key As String) As Boolean
+        Return String.Equals(Read(section, key), "True", StringComparison.OrdinalIgnoreCase)
+    End Function
+    ''' <summary>The number stored under key in the section (0 when none).</summary>
+    Public Function ReadDecimal(ByVal section As String, ByVal key As String) As Decimal
+        Dim value As Decimal
+        Decimal.TryParse(Read(section, key), value)
+        Return value
+    End Function
     Public Sub RemoveConfig(ByVal configName As String)
         source.Configs.Remove(configName)
     End Sub

@@ -45,6 +45,13 @@ namespace BELMEVEL.Reports.Collection.ItemMonthlySummary
             set { mCols = value; }
         }
 
+        /// <summary>The row's name as shown; the alias replaces it when the report shows aliases.</summary>
+        public string Description { get; set; }
+        public string Alias { get; set; }
+
+        /// <summary>The rows under this one.</summary>
+        public MonthlyRowCollection Rows { get; set; } = new MonthlyRowCollection();
+
         
 
         #endregion

@@ -19,7 +19,7 @@ namespace Syncfusion.Windows.Forms.Tools
         public Color ImageTransparentColor { get; set; }
         public bool ShowCloseButton { get; set; }
         public bool ShowToolTip { get; set; }
-        public Size TabItemSize { get; set; }
+        public SizeF TabItemSize { get; set; }
         public bool TabPageAutoScroll { get; set; }
         public bool ThemesEnabled { get; set; }
     }

@@ -96,6 +96,8 @@ Public Class AutoCompleteCombo
     Public _kwlType As eKeywordListType
     Public Property SortOrder As SortOrderType
     Public Property SourceDataString As String()
+    ''' <summary>Whether the combo completes the text as it is typed; stored.</summary>
+    Public Property AutoCompleteCombo As Boolean
     Public Property WatermarkText As String
     Public Property WatermarkEnabled As Boolean
     Public Property MaxDownItem As Integer

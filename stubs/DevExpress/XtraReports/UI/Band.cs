@@ -4,5 +4,7 @@ namespace DevExpress.XtraReports.UI
 {
     public class Band : XRControl
     {
+        /// <summary>The band's height; stored.</summary>
+        public int Height { get; set; }
     }
 }

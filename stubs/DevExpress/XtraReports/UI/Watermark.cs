@@ -10,5 +10,7 @@ namespace DevExpress.XtraReports.UI
         public Font Font { get; set; }
         public Color ForeColor { get; set; }
         public int TextTransparency { get; set; }
+        public bool ImageTiling { get; set; }
+        public bool ShowBehind { get; set; }
     }
 }

@@ -28,6 +28,9 @@ namespace DevExpress.XtraReports.UI
         public string Version { get; set; }
         public object DataSource { get; set; }
         public string DataMember { get; set; }
+        public DevExpress.XtraReports.ScriptsSource ScriptsSource { get; set; }
+        /// <summary>The binding source the designer hands the report its data through; stored.</summary>
+        public object BindingSource { get; set; }
 
         public event PrintEventHandler BeforePrint;
 
