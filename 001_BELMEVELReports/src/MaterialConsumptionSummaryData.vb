@@ -42,6 +42,11 @@ Public Class MaterialConsumptionSummaryData : Implements IReportData
         End Set
     End Property
 
+    ''' <summary>The top rows (those under no parent), each holding its child rows.</summary>
+    Private Function ParentOnly() As RowCollection
+        Return GetChildRows(0)
+    End Function
+
     Private Function GetChildRows(ByVal parentID As Integer) As RowCollection
         Dim rows As RowCollection
     End Function

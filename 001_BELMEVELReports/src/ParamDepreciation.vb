@@ -29,6 +29,6 @@ Public Class ParamDepreciation
     End Sub
 
     Public Property BeginDate As Date
-    Public Property DateRange As Date
+    Public Property DateRange As SLDateRange
     Public Property LedgerID As String
 End Class

@@ -21,4 +21,11 @@ Public Class ParamJobWorkAnalysis
     Public Property Group1Order As Object
     Public Property Group2Order As Object
     Public Property Group3Order As Object
+
+    ''' <summary>The job work analysis data for the options.</summary>
+    Public Shared Function DisplayJWA(ByVal options As ParamJobWorkAnalysis) As Collection.BalanceSheet.Data
+        Dim report As New JobWorkAnalysis
+        report.Options = options
+        Return report.GetData()
+    End Function
 End Class

@@ -245,7 +245,7 @@ Public Class PrintPageSettings
             Return Me.ReadInt32("Page Setup", "PaperSize")
         End Get
         Set(ByVal Value As Integer)
-            Me.Write(Value.ToString, "Page Setup", "PaperSize")
+            Me.Write("Page Setup", "PaperSize", Value.ToString)
         End Set
     End Property
 
@@ -255,7 +255,7 @@ Public Class PrintPageSettings
             Return Me.ReadBoolean("Page Setup", "Landscape")
         End Get
         Set(ByVal Value As Boolean)
-            Me.Write(Value.ToString, "Page Setup", "Landscape")
+            Me.Write("Page Setup", "Landscape", Value.ToString)
         End Set
     End Property
 
@@ -269,7 +269,7 @@ Public Class PrintPageSettings
             Return Me.ReadDecimal("Margin Setup", "LeftMargin")
         End Get
         Set(ByVal Value As Decimal)
-            Me.Write(Value.ToString, "Margin Setup", "LeftMargin")
+            Me.Write("Margin Setup", "LeftMargin", Value.ToString)
         End Set
     End Property
 
@@ -278,7 +278,7 @@ Public Class PrintPageSettings
             Return Me.ReadDecimal("Margin Setup", "RightMargin")
         End Get
         Set(ByVal Value As Decimal)
-            Me.Write(Value.ToString, "Margin Setup", "RightMargin")
+            Me.Write("Margin Setup", "RightMargin", Value.ToString)
         End Set
     End Property
 
@@ -287,7 +287,7 @@ Public Class PrintPageSettings
             Return Me.ReadDecimal("Margin Setup", "BottomMargin")
         End Get
         Set(ByVal Value As Decimal)
-            Me.Write(Value.ToString, "Margin Setup", "BottomMargin")
+            Me.Write("Margin Setup", "BottomMargin", Value.ToString)
         End Set
     End Property
 
@@ -296,7 +296,7 @@ Public Class PrintPageSettings
             Return Me.ReadDecimal("Margin Setup", "TopMargin")
         End Get
         Set(ByVal Value As Decimal)
-            Me.Write(Value.ToString, "Margin Setup", "TopMargin")
+            Me.Write("Margin Setup", "TopMargin", Value.ToString)
         End Set
     End Property
 
@@ -310,7 +310,7 @@ Public Class PrintPageSettings
             Return Me.Read("Printer Settings", "PrinterName")
         End Get
         Set(ByVal Value As String)
-            Me.Write(Value, "Printer Settings", "PrinterName")
+            Me.Write("Printer Settings", "PrinterName", Value)
         End Set
     End Property
 

@@ -39,6 +39,11 @@ Public Class ProjectMaterialConsumptionSummaryData : Implements IReportData
         End Set
     End Property
 
+    ''' <summary>The top rows (those under no parent), each holding its child rows.</summary>
+    Private Function ParentOnly() As RowCollection
+        Return GetChildRows(0)
+    End Function
+
     Private Function GetChildRows(ByVal parentID As Integer) As RowCollection
         Dim rows As RowCollection
     End Function

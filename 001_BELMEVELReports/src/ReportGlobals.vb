@@ -20,6 +20,27 @@ Public Module ReportGlobals
     Public strLedgerXml As Object
     Public strTransFilterXml As Object
 
+    ''' <summary>The value a Byte option resets to.</summary>
+    Public Const tStr As Byte = 0
+
+    ''' <summary>The scale factor keys the options store (default, thousands, lakhs, millions,
+    ''' crores) and, at the same index, the factor each divides the amounts by.</summary>
+    Public ReadOnly ScaleFactorArray As New ArrayList(New Integer() {0, 1, 2, 3, 4})
+    Public ReadOnly ScaleFactorList As Decimal() = {1D, 1000D, 100000D, 1000000D, 10000000D}
+
+    ''' <summary>The number of rows the query returns on the company database.</summary>
+    Public Function GetRecordCount(ByVal sql As String) As Integer
+        Return New DBMisc().GetDataTableSQL(sql).Rows.Count
+    End Function
+
+    ''' <summary>A reader over the query's rows on the company database; closing it closes its
+    ''' connection.</summary>
+    Public Function GetRecordsDR(ByVal sql As String) As SqlClient.SqlDataReader
+        Dim cn As New SqlClient.SqlConnection(SqlClientConnectionString(GetDatabase()))
+        cn.Open()
+        Return New SqlClient.SqlCommand(sql, cn).ExecuteReader(CommandBehavior.CloseConnection)
+    End Function
+
     ''' <summary>The string resource numbered id ("STR" &amp; id in the project's resources);
     ''' Nothing when there is none.</summary>
     Public Function ResString(ByVal id As Integer, Optional ByVal language As Integer = 0) As String

@@ -487,9 +487,7 @@ Public Class IssueSalesTaxFormsLetter
     ''' </summary>
     ''' <remarks></remarks>
     Sub New()
-        ' PendingSalesTaxFormsLetter offers a parameterless constructor, so no argument is
-        ' passed.
-        MyBase.New()
+        MyBase.New(Nothing)
     End Sub
 
     ''' <summary>
@@ -498,7 +496,7 @@ Public Class IssueSalesTaxFormsLetter
     ''' <param name="fileName"></param>
     ''' <remarks></remarks>
     Sub New(ByVal fileName As String)
-        MyBase.New()
+        MyBase.New(Nothing)
     End Sub
 
 #End Region ' "Constructor"

@@ -65,7 +65,7 @@ Public Class StockQueryData
 	''' </summary>
 	Public Function GetBatchRows(ByVal v As BELMEVEL.StockValuation.ValuationMethodFactory, ByVal groups As Syncfusion.Grouping.Group, ByVal method As BELMEVEL.StockValuation.eValuationMethod) As Collection.StockQuery.GodownBatchRowCollection
 		Dim rows As New Collection.StockQuery.GodownBatchRowCollection
-		Dim row As Collection.StockQuery.BatchNameRow
+		Dim row As Collection.StockQuery.GodownBatchRow
 		Dim bVal As Boolean
 		Dim rsBatches As ADODB.Recordset
 		Dim bFirst As Boolean

@@ -13,6 +13,8 @@ Namespace Global.BELMEVEL.UI.Controls
         End Enum
 
         Public Property NullValue() As Date
+        ''' <summary>Whether the date drops down a calendar; stored.</summary>
+        Public Property IsCalendar() As Boolean
         ''' <summary>The text a blank date stands for (e.g. "01-JAN-40").</summary>
         Public Property ValueDefault() As String
 

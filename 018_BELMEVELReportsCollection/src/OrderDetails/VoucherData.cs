@@ -17,6 +17,9 @@ namespace BELMEVEL.Reports.Collection.OrderDetails
         {
         }
 
+        /// <summary>The order's amount and rate (shown in the report's currency).</summary>
+        public decimal OrderAmount { get; set; }
+        public decimal OrderRate { get; set; }
         public VoucherRowCollection Goods { get; set; }
         public VoucherRowCollection Cleared { get; set; }
         public VoucherRowCollection Outstanding { get; set; }

@@ -5,7 +5,7 @@ using System.ComponentModel;
 
 namespace Syncfusion.Windows.Forms.Tools.XPMenus
 {
-    public class BarItem : Component
+    public class BarItem : BaseItem
     {
         public string Text { get; set; } = "";
         public bool BeginGroup { get; set; }

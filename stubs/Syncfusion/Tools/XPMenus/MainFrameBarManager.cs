@@ -1,6 +1,7 @@
 // Stand-in for Syncfusion.Windows.Forms.Tools.XPMenus.MainFrameBarManager (Syncfusion.Tools):
 // the menu/toolbar manager of a main form; holds its settings (the form's menus are built by
 // the DevExpress BarManager stand-in).
+using System.Collections.Generic;
 using System.ComponentModel;
 using System.Drawing;
 using System.Windows.Forms;
@@ -20,6 +21,9 @@ namespace Syncfusion.Windows.Forms.Tools.XPMenus
         public ImageList ImageList { get; set; }
         public bool MnemonicsEnabled { get; set; }
         public Form ParentForm { get; set; }
+        /// <summary>The form the bars belong to, and its bars; stored.</summary>
+        public Form Form { get; set; }
+        public List<Bar> Bars { get; } = new List<Bar>();
         public PopupMenu PopupMenu { get; set; }
         public bool ShowShortCutInToolTips { get; set; }
         public MainFrameBarManagerStyle Style { get; set; }

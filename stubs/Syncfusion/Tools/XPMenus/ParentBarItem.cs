@@ -8,6 +8,6 @@ namespace Syncfusion.Windows.Forms.Tools.XPMenus
     public class ParentBarItem : BarItem
     {
         public Size SubItemsSize { get; set; }
-        public List<BarItem> Items { get; } = new List<BarItem>();
+        public List<BaseItem> Items { get; } = new List<BaseItem>();
     }
 }
