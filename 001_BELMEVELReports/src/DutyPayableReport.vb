@@ -16,11 +16,11 @@ Public Class DutyPayableReport
 #Region " IReports "
 
     Public Sub ShowCustomize(ByVal eTab As BELMEVEL.eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements IReportForm.ShowCustomize
-        Dim frm As New ParamFormRG23_A_PartII(Me.DisplayOptions)
+        Dim frm As New DlgRG23_A_PartII(Me.DisplayOptions)
         frm.ShowDialog()
         ' The dialog result is not checked, so the options are read back from the form even when
         ' the dialog is cancelled.
-        Me.DisplayOptions = CType(frm.Options, ParamRG23_A_PartII)
+        Me.DisplayOptions = CType(frm.DisplayOptions, ParamRG23_A_PartII)
     End Sub
 
     ''' <summary>

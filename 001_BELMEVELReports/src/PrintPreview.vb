@@ -57,7 +57,7 @@ Partial Public Class frmPrintPreview
 
         ' A new document is built from grd and Settings on every regeneration, so changes to
         ' either take effect only from here.
-        Me.pd = New GridPrintAtLocDocument(Me.grd, Me.Settings)
+        Me.pd = New UI.GridPrintAtLocDocument(Me.grd, Me.Settings)
 
 
         AddHandler pd.Done, AddressOf PreviewGenerated
@@ -197,7 +197,7 @@ Partial Public Class frmPrintPreview
         Dim e As New ResizeGridEventArgs(Me.grd)
         RaiseEvent ResizeGrid(Me, e)
         If Not e.Cancel Then
-            Me.pd = New GridPrintAtLocDocument(Me.grd, Me.Settings)
+            Me.pd = New UI.GridPrintAtLocDocument(Me.grd, Me.Settings)
         End If
     End Sub
 

@@ -51,7 +51,7 @@ Partial Public Class frmAnnexure1
     Private Sub frmAnnexure1_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         ' Copies the global period into the options. GridLoadAnnexure reads Globals.Period itself,
         ' so this copy does not steer the query.
-        DisplayOptions.Period = Globals.Period
+        DisplayOptions.Period = ReportsCore.Globals.Period
     End Sub
 
     Private Sub grd_CurrentCellStartEditing(ByVal sender As Object, ByVal e As CancelEventArgs)
@@ -77,7 +77,7 @@ Partial Public Class frmAnnexure1
         ' preview still run.
         On Error GoTo err_Renamed
 
-        lPeriod = globals.Period
+        lPeriod = ReportsCore.Globals.Period
         varExcludeReconciledEntries = wclMain.GiveValue(BELMEVELConnection, "include_recon")
 
         ' *** Retrieve only those debtors which have isgroup=0

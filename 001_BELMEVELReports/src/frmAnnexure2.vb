@@ -71,7 +71,7 @@ Partial Public Class frmAnnexure2
     End Sub
     Private Sub frmAnnexure2_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         ' Copies the global period into the options each time the form loads.
-        DisplayOptions.Period = Globals.Period
+        DisplayOptions.Period = ReportsCore.Globals.Period
     End Sub
 #End Region
 

@@ -10,6 +10,9 @@ Public Module Globals
 
 	Public DT_FORMAT As String
 
+    ''' <summary>The period (month) the annexure reports run for.</summary>
+    Public Period As Integer
+
     ''' <summary>
     ''' Both overloads return the net profit-and-loss figure.
     ''' </summary>
