@@ -146,6 +146,11 @@ Public Class BaseDlgReportCustomize
         LayoutBase()
     End Sub
 
+    ''' <summary>The dialog offers no period (date) options.</summary>
+    Protected Sub DisablePeriodOptions()
+        bDateTab = False
+    End Sub
+
     Public Sub New(ByVal bFontTab As Boolean, ByVal bChartTab As Boolean, ByVal bDateTab As Boolean, ByVal eTab As eTabIndex, ByVal iUserTabIndex As Integer, Optional ByVal selectControl As Object = Nothing, Optional ByVal bShowAppearanceOfName As Boolean = False)
         Me.bFontTab = bFontTab
         Me.bChartTab = bChartTab

@@ -319,7 +319,7 @@ Public Class ParamStockSummary : Inherits ReportOptionsBase : Implements IParamS
 
 #End Region
 
-    Public Property AppStkItemName As String
+    Public AppStkItemName As StoreSingleValue
     Public Property AppearanceOfStockItemNames As Object
     Public Property ConvertVoucherAlt As Object
     Public Property DetClosingStock As Object

@@ -5,6 +5,7 @@
 Public Module ReportConstants
     Public ReadOnly ColorGhostWhite As Color = Color.GhostWhite
     Public Const TEXT_NONE As String = "None"
+    Public Const TEXT_STOCKITEM As String = "Stock Item"
     Public Const Value_Unspecified As Integer = -1
     Public Const CONST_All As Integer = -1
 End Module

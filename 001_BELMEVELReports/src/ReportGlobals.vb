@@ -12,6 +12,38 @@ Public Module ReportGlobals
         End Get
     End Property
 
+    ''' <summary>The ADO connection string of the open company's database.</summary>
+    Public ReadOnly Property mstrConnectionString() As String
+        Get
+            Return gCon.GetConnectionString
+        End Get
+    End Property
+
+    ''' <summary>What the reports' SQL wraps a quoted date in; the server reads the quoted date
+    ''' as it is.</summary>
+    Public Const mstrDateFunction As String = ""
+
+    ''' <summary>A database value as a date, a whole number or an amount; Null gives the type's empty value.</summary>
+    Public Function GetDBDate(ByVal value As Object) As Date
+        If value Is Nothing OrElse IsDBNull(value) Then Return Nothing
+        Return CDate(value)
+    End Function
+
+    Public Function GetDBInt(ByVal value As Object) As Integer
+        If value Is Nothing OrElse IsDBNull(value) Then Return 0
+        Return CInt(value)
+    End Function
+
+    Public Function GetDBCur(ByVal value As Object) As Decimal
+        If value Is Nothing OrElse IsDBNull(value) Then Return 0D
+        Return CDec(value)
+    End Function
+
+    ''' <summary>The last day of the month the date falls in.</summary>
+    Public Function LastDayOfMonth(ByVal d As Date) As Date
+        Return New Date(d.Year, d.Month, Date.DaysInMonth(d.Year, d.Month))
+    End Function
+
     ''' <summary>True when the report options changed and the grid must be rebuilt.</summary>
     Public Change As Boolean
 

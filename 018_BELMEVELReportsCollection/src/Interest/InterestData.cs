@@ -22,6 +22,10 @@ namespace BELMEVEL.Reports.Collection.Interest
         [MethodImpl(MethodImplOptions.NoInlining)]
         public InterestData() { }
 
+        /// <summary>An amount of the report and the currency it is in, for converting to the base currency.</summary>
+        public decimal xValue { get; set; }
+        public string sCurrency { get; set; }
+
         #endregion
 
         #region Properties

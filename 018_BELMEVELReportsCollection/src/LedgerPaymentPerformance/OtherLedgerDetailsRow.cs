@@ -20,6 +20,10 @@ namespace BELMEVEL.Reports.Collection.LedgerPaymentPerformance {
 	/// </summary>
 	private LedgerPaymentRowCollection mRowDetails;
 
+      /// <summary>An amount of the ledger and the currency it is in, for converting to the base currency.</summary>
+      public decimal XValue { get; set; }
+      public int NewCurrencyID { get; set; }
+
       public decimal ForexGainLoss 
 	{
 	  get{return mForexGainLoss;}
