@@ -36,6 +36,6 @@ Public Class ParamDepreciation
     End Function
 
     Public Property BeginDate As Date
-    Public Property DateRange As Date
+    Public Property DateRange As SLDateRange
     Public Property LedgerID As String
 End Class

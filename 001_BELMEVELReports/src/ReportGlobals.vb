@@ -12,6 +12,38 @@ Public Module ReportGlobals
         End Get
     End Property
 
+    ''' <summary>The ADO connection string of the open company's database.</summary>
+    Public ReadOnly Property mstrConnectionString() As String
+        Get
+            Return gCon.GetConnectionString
+        End Get
+    End Property
+
+    ''' <summary>What the reports' SQL wraps a quoted date in; the server reads the quoted date
+    ''' as it is.</summary>
+    Public Const mstrDateFunction As String = ""
+
+    ''' <summary>A database value as a date, a whole number or an amount; Null gives the type's empty value.</summary>
+    Public Function GetDBDate(ByVal value As Object) As Date
+        If value Is Nothing OrElse IsDBNull(value) Then Return Nothing
+        Return CDate(value)
+    End Function
+
+    Public Function GetDBInt(ByVal value As Object) As Integer
+        If value Is Nothing OrElse IsDBNull(value) Then Return 0
+        Return CInt(value)
+    End Function
+
+    Public Function GetDBCur(ByVal value As Object) As Decimal
+        If value Is Nothing OrElse IsDBNull(value) Then Return 0D
+        Return CDec(value)
+    End Function
+
+    ''' <summary>The last day of the month the date falls in.</summary>
+    Public Function LastDayOfMonth(ByVal d As Date) As Date
+        Return New Date(d.Year, d.Month, Date.DaysInMonth(d.Year, d.Month))
+    End Function
+
     ''' <summary>True when the report options changed and the grid must be rebuilt.</summary>
     Public Change As Boolean
 
@@ -19,6 +51,27 @@ Public Module ReportGlobals
     Public gDefCurrency As Object
     Public strLedgerXml As Object
     Public strTransFilterXml As Object
+
+    ''' <summary>The value a Byte option resets to.</summary>
+    Public Const tStr As Byte = 0
+
+    ''' <summary>The scale factor keys the options store (default, thousands, lakhs, millions,
+    ''' crores) and, at the same index, the factor each divides the amounts by.</summary>
+    Public ReadOnly ScaleFactorArray As New ArrayList(New Integer() {0, 1, 2, 3, 4})
+    Public ReadOnly ScaleFactorList As Decimal() = {1D, 1000D, 100000D, 1000000D, 10000000D}
+
+    ''' <summary>The number of rows the query returns on the company database.</summary>
+    Public Function GetRecordCount(ByVal sql As String) As Integer
+        Return New DBMisc().GetDataTableSQL(sql).Rows.Count
+    End Function
+
+    ''' <summary>A reader over the query's rows on the company database; closing it closes its
+    ''' connection.</summary>
+    Public Function GetRecordsDR(ByVal sql As String) As SqlClient.SqlDataReader
+        Dim cn As New SqlClient.SqlConnection(SqlClientConnectionString(GetDatabase()))
+        cn.Open()
+        Return New SqlClient.SqlCommand(sql, cn).ExecuteReader(CommandBehavior.CloseConnection)
+    End Function
 
     ''' <summary>The string resource numbered id ("STR" &amp; id in the project's resources);
     ''' Nothing when there is none.</summary>
