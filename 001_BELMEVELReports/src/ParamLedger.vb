@@ -6,5 +6,5 @@ Public Class ParamLedger
     Inherits ReportOptionsBase
 
     Public Property LedgerID As Integer
-    Public Property DateRange As Date
+    Public Property DateRange As SLDateRange
 End Class

@@ -121,7 +121,7 @@ Partial Public Class frmJobWorkAnalysis
 
         ' ShowGridNewVer and FillHeader both read merge, so they must run after this assignment
         ' completes.
-        merge = jobDataMerge.CreateData()
+        merge = jobDataMerge.DoWork()
 
     End Sub
     ''' <summary>
