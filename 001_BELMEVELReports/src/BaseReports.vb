@@ -202,7 +202,7 @@ Public Class BaseReports
 
     ''' <summary>Runs a statement that changes the company database; returns the rows it touched.</summary>
     Protected Shared Function ExecDMLCommand(ByVal sql As String) As Integer
-        Return New DBMisc().ExecSQLQuery(sql)
+        Return SQLHelper.ExecuteNonQuery(sql)
     End Function
 
     ''' <summary>The filters put on the report's columns (column, condition, values).</summary>
