@@ -21,6 +21,18 @@ namespace Syncfusion.Windows.Forms.Grid
         /// <summary>The size of rows (columns) from..to; setting it sizes them all.</summary>
         public int this[int from, int to] { get { return this[from]; } set { SetRange(from, to, value); } }
 
+        /// <summary>Fits each column of range (Left..Right) to the widest text of its cells.</summary>
+        public void ResizeToFit(GridRangeInfo range)
+        {
+            for (int c = range.Left; c <= range.Right; c++)
+            {
+                int w = 0;
+                for (int r = 0; r <= model.RowCount; r++)
+                    w = System.Math.Max(w, System.Windows.Forms.TextRenderer.MeasureText(model[r, c].Text ?? "", System.Windows.Forms.Control.DefaultFont).Width + 6);
+                this[c] = w;
+            }
+        }
+
         public void SetSize(int index, int size) { this[index] = size; }
         public void SetRange(int from, int to, int size) { for (int i = from; i <= to; i++) sizes[i] = size; model.OnChanged(); }
 
