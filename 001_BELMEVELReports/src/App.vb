@@ -10,19 +10,10 @@ Public NotInheritable Class App
     ''' <summary>The program's main window; the program sets it when it opens.</summary>
     Public Shared Property MainForm() As Object
 
-    ''' <summary>The first day of the period the reports cover.</summary>
-    Public Shared ReadOnly Property DTFrom() As Date
-        Get
-            Return gFromDate
-        End Get
-    End Property
-
-    ''' <summary>The last day of the period the reports cover.</summary>
-    Public Shared ReadOnly Property DTTo() As Date
-        Get
-            Return gToDate
-        End Get
-    End Property
+    ''' <summary>The first and last day of the period the reports cover (the open company's period
+    ''' until a report sets its own).</summary>
+    Public Shared Property DTFrom() As Date = gFromDate
+    Public Shared Property DTTo() As Date = gToDate
 
     ''' <summary>The name the user logged in with.</summary>
     Public Shared ReadOnly Property LoginID() As String

@@ -84,6 +84,16 @@ Public Class BaseReports
         Return style
     End Function
 
+    ''' <summary>The number in a cell of the report's main grid.</summary>
+    Protected Property Float(ByVal rowIndex As Integer, ByVal colIndex As Integer) As Double
+        Get
+            Return Val(gcBase(rowIndex, colIndex).CellValue)
+        End Get
+        Set(ByVal value As Double)
+            gcBase(rowIndex, colIndex).CellValue = value
+        End Set
+    End Property
+
     ''' <summary>Shows again every row of the main grid that a collapsed (plus) row had hidden.</summary>
     Protected Sub ExpandAll()
         If gcBase Is Nothing Then Return

@@ -73,6 +73,18 @@ Public Module ReportGlobals
         Return New SqlClient.SqlCommand(sql, cn).ExecuteReader(CommandBehavior.CloseConnection)
     End Function
 
+    ''' <summary>Gives every other row of the grid the light row colour.</summary>
+    Public Sub updateBackColor(ByVal grid As GridExtensions.BaseGrid)
+        grid.BackColorAlternate = ColorGhostWhite
+    End Sub
+
+    ''' <summary>Makes the period the reports cover (App.DTFrom, App.DTTo) the report's own from and
+    ''' to dates; dates left empty keep the period as it is.</summary>
+    Public Sub ExpandDTFromPeriod(ByVal periodID As Object, ByVal fromDate As Object, ByVal toDate As Object)
+        If IsDate(fromDate) Then App.DTFrom = CDate(fromDate)
+        If IsDate(toDate) Then App.DTTo = CDate(toDate)
+    End Sub
+
     ''' <summary>The string resource numbered id ("STR" &amp; id in the project's resources);
     ''' Nothing when there is none.</summary>
     Public Function ResString(ByVal id As Integer, Optional ByVal language As Integer = 0) As String

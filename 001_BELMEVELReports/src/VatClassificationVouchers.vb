@@ -264,4 +264,18 @@ End Class
     Public Property CustomPeriodID As Object
     Public Property ToDate As Object
     Public Property fromDate As Object
+
+    ''' <summary>
+    ''' The options a caption shows: each "1" in mask picks the option at its place (the VAT
+    ''' classification, the period, the from date, the to date); the picked values are joined
+    ''' with ", ".
+    ''' </summary>
+    Public Function GetOptionString(ByVal mask As String) As String
+        Dim values() As Object = {VatClassificationID, CustomPeriodID, fromDate, ToDate}
+        Dim picked As New List(Of String)
+        For i As Integer = 0 To Math.Min(mask.Length, values.Length) - 1
+            If mask(i) = "1"c AndAlso values(i) IsNot Nothing Then picked.Add(values(i).ToString())
+        Next
+        Return String.Join(", ", picked)
+    End Function
 End Class

@@ -6,6 +6,9 @@ namespace GridExtensions
         private readonly BaseGrid grid;
         internal GridProxyProperties(BaseGrid grid) { this.grid = grid; }
 
+        /// <summary>The grid's number of columns.</summary>
+        public int ColCount { get { return grid.ColCount; } set { grid.ColCount = value; } }
+
         /// <summary>Sets the width of columns fromCol..toCol.</summary>
         public void SetColWidth(int fromCol, int toCol, int width)
         {

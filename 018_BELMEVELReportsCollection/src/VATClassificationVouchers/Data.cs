@@ -25,6 +25,9 @@ namespace BELMEVEL.Reports.Collection.VATClassificationVouchers
 
         #region Properties
 
+        /// <summary>The VAT classification the totals are for.</summary>
+        public int VATClassificationID { get; set; }
+
         /// <summary>
         /// Name of the VAT Classification
         /// </summary>

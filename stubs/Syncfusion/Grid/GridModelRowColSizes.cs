@@ -18,6 +18,13 @@ namespace Syncfusion.Windows.Forms.Grid
             set { sizes[index] = value < 0 ? 0 : value; model.OnChanged(); }
         }
 
+        /// <summary>Sets the size of rows (columns) from..to; reads the size of from.</summary>
+        public int this[int from, int to]
+        {
+            get { return this[from]; }
+            set { SetRange(from, to, value < 0 ? 0 : value); }
+        }
+
         public void SetSize(int index, int size) { this[index] = size; }
         public void SetRange(int from, int to, int size) { for (int i = from; i <= to; i++) sizes[i] = size; model.OnChanged(); }
 

@@ -2,5 +2,5 @@
 // served): horizontal placement of a cell's text, the same values as GridHorizontalAlignment.
 namespace Syncfusion.Windows.Forms.Grid
 {
-    public enum GridTextAlign { General, Left, Center, Right }
+    public enum GridTextAlign { General, Left, Center, Right, LeftCenter = Left }
 }
