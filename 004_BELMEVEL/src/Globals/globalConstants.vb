@@ -13,6 +13,12 @@ Public NotInheritable Class globalConstants
     Public Shared UtilityLibrary As String = "BELMEVEL"
     Public Shared sqlServerPassword As String = ""
 
+    ''' <summary>The message of a branch check that leaves the decision to the per-window rights
+    ''' (an ordinary, not an administrating, user).</summary>
+    Public Const GENERIC_USER As String = "GENERIC_USER"
+    ''' <summary>The settings the branch check is handed; this edition's check reads none.</summary>
+    Public Shared SystemParameters As Object
+
     ''' <summary>
     ''' The ADO connection string of the current company database, ending with ';'. The server is
     ''' the one setting ADODB.SqlServerSetting reads.
