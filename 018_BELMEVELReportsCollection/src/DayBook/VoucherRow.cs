@@ -252,8 +252,7 @@ namespace BELMEVEL.Reports.Collection.DayBook
         public string NumericVch1 { get; set; }
         public string NumericVch2 { get; set; }
         public string NumericVch3 { get; set; }
-        /// <summary>The names the bank reconciliation reads: ledger, voucher type, id, date, debit and credit.</summary>
-        public string Ledgername { get { return Particulars; } set { Particulars = value; } }
+        /// <summary>The names the bank reconciliation reads (its ledger name is LedgerName): voucher type, id, date, debit and credit.</summary>
         public string Vchtype { get { return VoucherType; } set { VoucherType = value; } }
         public int ID { get { return VoucherID; } set { VoucherID = value; } }
         public DateTime Date_Renamed { get { return VoucherDate; } set { VoucherDate = value; } }
