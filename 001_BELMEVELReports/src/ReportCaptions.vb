@@ -14,4 +14,12 @@ Public Module ReportCaptions
     Public Const mlstrTotalDays As String = "Days"
     Public Const mlstrNature As String = "Nature"
     Public Const mstrCreditNoteOS As String = "Credit Note Outstanding"
+
+    ''' <summary>The heading of the column named key (the key itself when it has no other heading).</summary>
+    Public Function getColumnHeader(ByVal key As String) As String
+        Select Case key
+            Case "Days" : Return mlstrTotalDays
+            Case Else : Return key
+        End Select
+    End Function
 End Module
