@@ -74,8 +74,6 @@ namespace Syncfusion.Windows.Forms.Grid
         public GridTextAlign TextAlign { get { return (GridTextAlign)HorizontalAlignment; } set { HorizontalAlignment = (GridHorizontalAlignment)value; } }
         /// <summary>The horizontal placement of the text (TextAlign).</summary>
         public GridTextAlign Alignment { get { return TextAlign; } set { TextAlign = value; } }
-        /// <summary>Whether the cell stays in place when the grid scrolls sideways; stored.</summary>
-        public bool FrozenCol { get; set; }
         public GridVerticalAlignment VerticalAlignment { get { return verticalAlignment; } set { verticalAlignment = value; Changed(); } }
 
         public GridFontInfo Font { get { return font ?? (font = new GridFontInfo(this)); } }
