@@ -104,6 +104,15 @@ Imports tr = BELMEVEL.Reports.Data.JobWorkAnalysisTableAdapters
     End Sub
 #End Region
 
+    ''' <summary>
+    ''' Drops what the previous run merged (rows, totals), so a reused merge object starts empty.
+    ''' </summary>
+    Public Sub Clear()
+        mergedData = Nothing
+        arrTotal = Nothing
+        s = Nothing
+    End Sub
+
 #Region "DoWork"
     Public Function DoWork() As Collection.BalanceSheet.Data
         Dim data As New Collection.BalanceSheet.Data

@@ -343,4 +343,55 @@ Partial Public Class frmItemMovementAnalysis
 
     End Function
 
+#Region "XML export and menus"
+    ''' <summary>The report's XML export as it is written (GetXML with a tag type appends here).</summary>
+    Private sTagAttributeValue As New System.Text.StringBuilder
+    Private Const quote As String = """"
+    Private mXmlDocTag, mXmlSectionTag, mXmlFormTag As String
+    Private ReadOnly mObjMenu As New FormMenu
+    Private ReadOnly mCustomizeTabs As New CustomizeTabs(Sub(t, i) ShowTabbedCustomize(Me, t, i))
+
+    ''' <summary>Names the document, section and form tags the XML export is wrapped in.</summary>
+    Private Sub SetXMLTags(ByVal docTag As String, ByVal sectionTag As String, ByVal formTag As String)
+        mXmlDocTag = docTag
+        mXmlSectionTag = sectionTag
+        mXmlFormTag = formTag
+    End Sub
+
+    ''' <summary>One tag of the XML export: the opening tag with its attributes, the closing tag, or
+    ''' the whole element with value.</summary>
+    Private Overloads Function GetXML(ByVal sTag As String, ByVal sValue As String, ByVal sAttributes As String, ByVal tagType As eTagType) As String
+        Select Case tagType
+            Case eTagType.OPEN : Return "<" & sTag & sAttributes & ">"
+            Case eTagType.CLOSE : Return "</" & sTag & ">"
+            Case Else : Return "<" & sTag & sAttributes & ">" & System.Security.SecurityElement.Escape(sValue) & "</" & sTag & ">"
+        End Select
+    End Function
+
+    ''' <summary>Switches item index of a main menu on or off while this report is open.</summary>
+    Private Sub EnableDisableFormMenuItems(ByVal menu As eMenuBar, ByVal index As Integer, ByVal enabled As Boolean)
+        mObjMenu.SetEnabled(menu, index, enabled)
+    End Sub
+
+    ''' <summary>The number of divisions of the company. Guess: the program keeps no division list,
+    ''' so there are none.</summary>
+    Private Function GetDivisionCount() As Integer
+        Return 0
+    End Function
+
+    ''' <summary>Escape on the form closes the report.</summary>
+    Private Sub HandleKeyPress(ByVal ctrl As Control, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Escape Then Me.Close()
+    End Sub
+
+    ''' <summary>Enter on a body row of the grid drills down into it (as a double click on column
+    ''' drillCol would).</summary>
+    Private Sub HandleGridKeyDown(ByVal grid As GridExtensions.MyGridControl, ByVal e As KeyEventArgs, ByVal drillCol As Integer)
+        If e.KeyCode = Keys.Enter AndAlso grid.CurrentCell.RowIndex > 0 Then
+            DrillDown(grid.CurrentCell.RowIndex, drillCol)
+            e.Handled = True
+        End If
+    End Sub
+#End Region
+
 End Class

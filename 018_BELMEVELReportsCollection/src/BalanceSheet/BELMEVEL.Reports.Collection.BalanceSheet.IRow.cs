@@ -19,6 +19,8 @@ namespace BELMEVEL.Reports.Collection.BalanceSheet
 		/// Child rows, so lines can nest under group lines.
 		/// </summary>
 		RowCollection Rows { get; set; }
+		/// <summary>Whether the line is a group that opens into its child rows.</summary>
+		bool Expandable { get; set; }
 		new string ToString();
 	}
 }

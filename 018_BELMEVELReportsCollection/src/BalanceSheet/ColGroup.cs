@@ -91,6 +91,19 @@ namespace BELMEVEL.Reports.Collection.BalanceSheet
             return s.ToString();
         }
     
+        /// <summary>
+        /// The heading of the column group, and its child columns (each with its own Caption) as
+        /// the multi-column reports lay them out under it: group[i], group.Count. Guess from the job
+        /// work analysis screen, the only caller.
+        /// </summary>
+        public string Caption { get; set; }
+        private readonly System.Collections.Generic.List<ColGroup> children = new System.Collections.Generic.List<ColGroup>();
+        public ColGroup this[int index] { get { return children[index]; } }
+        public int Count { get { return children.Count; } }
+        public System.Collections.Generic.List<ColGroup> ChildColumns { get { return children; } }
+        /// <summary>The number of child columns (Count).</summary>
+        public int ChildColumnCount { get { return children.Count; } }
+
         /// <summary>Whether the group shows its percentage / budget.</summary>
         public bool ShowPercent { get; set; }
         public bool ShowBudget { get; set; }

@@ -60,6 +60,10 @@ namespace BELMEVEL.Reports.Collection.BalanceSheet
         /// <summary>The report's rows (a tree) and its column groups (one per period or company).</summary>
         public RowCollection Rows { get { return mRows; } set { mRows = value; } }
         public ColGroupCollection ColGroups { get { return mColGroups; } set { mColGroups = value; } }
+        private System.Collections.Generic.List<ColGroup> mColumns = new System.Collections.Generic.List<ColGroup>();
+        /// <summary>The column groups of the heading, each with its child columns (Columns(0)(1).Caption);
+        /// a guess from the job work analysis screen, which reads it.</summary>
+        public System.Collections.Generic.List<ColGroup> Columns { get { return mColumns; } set { mColumns = value; } }
         /// <summary>Whether the rows are sorted by caption when merged.</summary>
         public bool AutoSort { get; set; }
         /// <summary>The IDs of the column groups, in order.</summary>

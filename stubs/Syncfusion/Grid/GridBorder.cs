@@ -10,6 +10,8 @@ namespace Syncfusion.Windows.Forms.Grid
     {
         public GridBorder(GridBorderStyle style) : this(style, Color.Black) { }
         public GridBorder(GridBorderStyle style, Color color) { Style = style; Color = color; }
+        /// <summary>A border drawn (visible) or not, in color and style.</summary>
+        public GridBorder(bool visible, Color color, GridBorderStyle style) : this(visible ? style : GridBorderStyle.None, color) { }
 
         public GridBorderStyle Style { get; set; }
         public Color Color { get; set; }

@@ -71,6 +71,22 @@ namespace Syncfusion.Windows.Forms.Grid
             }
         }
 
+        /// <summary>The cells of a range (from the top left cell of from to the bottom right cell of to);
+        /// what is set on its CellProperties goes to every cell of it.</summary>
+        public GridModelRange Ranges(GridRangeInfo from, GridRangeInfo to)
+        {
+            return Ranges(GridRangeInfo.Cells(Math.Min(from.Top, to.Top), Math.Min(from.Left, to.Left), Math.Max(from.Bottom, to.Bottom), Math.Max(from.Right, to.Right)));
+        }
+
+        public GridModelRange Ranges(GridRangeInfo range) { return new GridModelRange(this, range); }
+
+        /// <summary>The row of the grid that holds the cell style s (-1 when it is no cell of this grid).</summary>
+        internal int RowOf(GridStyleInfo s)
+        {
+            foreach (KeyValuePair<long, GridStyleInfo> kv in cells) if (ReferenceEquals(kv.Value, s)) return (int)(kv.Key >> 32);
+            return -1;
+        }
+
         /// <summary>The style of a cell if it was ever set, else null.</summary>
         public GridStyleInfo Peek(int row, int col)
         {

@@ -25,7 +25,8 @@ namespace Syncfusion.Windows.Forms.Grid
         public int FrozenCols { get { return FrozenCount; } set { FrozenCount = value; } }
         /// <summary>Rows (columns) kept hidden at the end; stored only.</summary>
         public int HideCount { get; set; }
-        public bool Resizeable { get; set; }
+        /// <summary>Whether rows (columns) may be resized: all of them, or one by its index.</summary>
+        public GridCellFlags Resizeable { get; set; }
 
         /// <summary>Which rows head a group, and each row's outline level; stored.</summary>
         public GridRowColValues<bool> IsGroupRow { get; } = new GridRowColValues<bool>();

@@ -26,7 +26,10 @@ namespace Syncfusion.Windows.Forms.Grid
 
         public GridStyleInfo() { }
 
-        internal void Changed() { if (Owner != null) Owner.OnChanged(); }
+        /// <summary>Set on the style a GridModel.Ranges hands out: each change is copied to the cells of the range.</summary>
+        internal Action<GridStyleInfo> RangeTarget;
+
+        internal void Changed() { if (Owner != null) Owner.OnChanged(); if (RangeTarget != null) RangeTarget(this); }
 
         /// <summary>The cell's value; Text shows it as a string.</summary>
         public object CellValue { get { return cellValue; } set { cellValue = value; formattedText = null; Changed(); } }
@@ -131,6 +134,21 @@ namespace Syncfusion.Windows.Forms.Grid
         public static implicit operator GridStyleInfo(int value) { return new GridStyleInfo { cellValue = value, ValueOnly = true }; }
         public static implicit operator GridStyleInfo(double value) { return new GridStyleInfo { cellValue = value, ValueOnly = true }; }
         public static implicit operator GridStyleInfo(DBNull value) { return new GridStyleInfo { cellValue = value, ValueOnly = true }; }
+        /// <summary>The grid row holding this cell (its Cells reach the row's other cells).</summary>
+        public GridRowColInfo Row { get { return Owner == null ? null : Owner.Rows[Owner.RowOf(this)]; } }
+        /// <summary>The grid (model) holding this cell.</summary>
+        public GridModel Parent { get { return Owner; } }
+
+        /// <summary>A cell compared with a number (its value read as a number; empty is 0).</summary>
+        public static bool operator ==(GridStyleInfo style, decimal value) { return CellNumber(style) == value; }
+        public static bool operator !=(GridStyleInfo style, decimal value) { return CellNumber(style) != value; }
+        private static decimal CellNumber(GridStyleInfo style)
+        {
+            decimal d;
+            return style != null && decimal.TryParse(style.Text, out d) ? d : 0m;
+        }
+        public override bool Equals(object obj) { return ReferenceEquals(this, obj); }
+        public override int GetHashCode() { return base.GetHashCode(); }
         /// <summary>A cell read as its text.</summary>
         public static implicit operator string(GridStyleInfo style) { return style == null ? null : style.Text; }
     }
