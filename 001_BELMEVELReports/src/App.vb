@@ -15,6 +15,9 @@ Public NotInheritable Class App
     Public Shared Property DTFrom() As Date = gFromDate
     Public Shared Property DTTo() As Date = gToDate
 
+    ''' <summary>The logged-in user's rights to the activities reports offer.</summary>
+    Public Shared ReadOnly Property UserActivityDetails() As New UserActivityDetails
+
     ''' <summary>The name the user logged in with.</summary>
     Public Shared ReadOnly Property LoginID() As String
         Get

@@ -56,7 +56,7 @@ Imports CSLCommon.Interface
     ''' voucher details of the class.
     ''' </summary>
     Private Function GetLedgerName() As String
-        Return _belmevel.sqlhelper.max(" Ledg_Name", "VoucherDetails inner join ledgers on VoucherDetails.Tran_Ledg = ledgers.ledg_id",
+        Return sqlhelper.max(" Ledg_Name", "VoucherDetails inner join ledgers on VoucherDetails.Tran_Ledg = ledgers.ledg_id",
          "VoucherDetails.Cls_Id='" & Replace(CStr(DisplayOptions.ClassID), "'", "''") &
          "' and Voch_Type  in ('" & enmVochType.BANKPAY.VochTypeChar & "','" & enmVochType.BANKRECV.VochTypeChar & "') and Active='" & 1 & "'")
     End Function
@@ -414,9 +414,88 @@ Imports CSLCommon.Interface
     End Sub
     Private Function GetVoucherData() As Collection.DayBook.VoucherData
         Dim dayBookData As Collection.DayBook.Data
-        dayBookData.VoucherData()
+        Return dayBookData.VoucherData(0)
     End Function
     Protected Overrides Function GetXML() As String
     End Function
+
+#Region "Links, voucher drill-down and audit columns"
+    ''' <summary>Whether Customize may open the options again (the report was shown once).</summary>
+    Private redisplayCust As Boolean = True
+    ''' <summary>True while the report itself writes the grid (its edits are no user edits).</summary>
+    Private eventcheck As Boolean
+    Private ReadOnly mLinks As New Dictionary(Of Integer, Action(Of Integer, Integer))
+
+    ''' <summary>
+    ''' Makes column col of gcBase a link: a click on one of its data rows runs handler with the
+    ''' row and column (caption names the link; the grid shows no tooltips).
+    ''' </summary>
+    Private Sub Plus(ByVal col As Integer, ByVal status As GridRangeStatus, ByVal caption As String, ByVal handler As Action(Of Integer, Integer))
+        If mLinks.Count = 0 Then AddHandler gcBase.CellClick, AddressOf Link_CellClick
+        mLinks(col) = handler
+    End Sub
+
+    Private Sub Link_CellClick(ByVal sender As Object, ByVal e As GridCellClickEventArgs)
+        Dim handler As Action(Of Integer, Integer) = Nothing
+        If e.RowIndex >= dStartrow AndAlso e.RowIndex < gcBase.RowCount AndAlso mLinks.TryGetValue(e.ColIndex, handler) Then handler(e.RowIndex, e.ColIndex)
+    End Sub
+
+    ''' <summary>Opens the voucher of the row.</summary>
+    Private Sub VoucherLink(ByVal rowIndex As Integer, ByVal colIndex As Integer)
+        VchDetail(gcBase.Integer(rowIndex, ECOL.ID), gcBase.Alpha(rowIndex, ECOL.VType))
+    End Sub
+
+    ''' <summary>Opens voucher id of voucher type vType in the program's main window.</summary>
+    Private Sub VchDetail(ByVal id As Integer, ByVal vType As String)
+        If id <= 0 OrElse App.MainForm Is Nothing Then Return
+        App.MainForm.ShowVoucher(id, vType)
+    End Sub
+
+    ''' <summary>The data the report is built from: the sender's own data builder when it has
+    ''' one, else an empty day book (no day-book data builder exists in the reports; guess).</summary>
+    Private Function GetdataOptional(ByVal sender As Object) As IReportData
+        Dim data As IReportData = TryCast(sender, IReportData)
+        If data IsNot Nothing Then Return data
+        Return New EmptyDayBookData(DisplayOptions)
+    End Function
+
+    ''' <summary>Whether the company's table has the column ("Table.Column").</summary>
+    Private Function IsColumnPresent(ByVal tableColumn As String) As Boolean
+        Dim parts As String() = tableColumn.Split("."c)
+        Return CInt(New DBMisc().ExecuteQueryReturnField("SELECT COUNT(*) FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = @p0 AND COLUMN_NAME = @p1", parts(0), parts(parts.Length - 1))) > 0
+    End Function
+
+    ''' <summary>
+    ''' Shows the audit column (who wrote the voucher, read through the ledger column
+    ''' tableColumn) after the report's columns and returns the row the voucher rows start at
+    ''' (the last row, as without audit). Guess: the audit column only gets its heading here.
+    ''' </summary>
+    Private Function SetAuditReport(ByVal tableColumn As String) As Integer
+        gcBase.ColCount = Math.Max(gcBase.ColCount, ECOL.CrAmount + 1)
+        gcBase.Item(0, ECOL.CrAmount + 1).CellValue = "Created By"
+        Return gcBase.RowCount - 1
+    End Function
+
+    ''' <summary>The last voucher row: the row before the grand total (the only row whose bank
+    ''' date stays editable).</summary>
+    Private Function recentrowindex() As Integer
+        Return gcBase.RowCount - 2
+    End Function
+
+    Private Sub CustomizeGridEnhanced(ByVal grid As GridControl, ByVal gridTotal As GridControl, ByVal bShowRowHeaders As Boolean)
+        ExGridInitialize(grid)
+        ExGridInitialize(gridTotal)
+        grid.Cols(0).Hidden = Not bShowRowHeaders
+        gridTotal.Cols(0).Hidden = Not bShowRowHeaders
+    End Sub
+
+    Private Sub ResizeWindowToOptimal()
+        ResizeReport()
+    End Sub
+
+    Private Sub PrintReport(ByVal frm As Form)
+        Preview()
+    End Sub
+#End Region
 
 End Class

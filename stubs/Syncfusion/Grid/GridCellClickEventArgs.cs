@@ -11,5 +11,16 @@ namespace Syncfusion.Windows.Forms.Grid
         public GridCellClickEventArgs(int rowIndex, int colIndex, MouseEventArgs mouseEventArgs) : base(rowIndex, colIndex) { MouseEventArgs = mouseEventArgs; }
         public GridCellClickEventArgs(int rowIndex, int colIndex) : this(rowIndex, colIndex, null) { }
         public MouseEventArgs MouseEventArgs { get; private set; }
+        /// <summary>The mouse button of the click (None when the click came from the keyboard).</summary>
+        public ClickType ClickType
+        {
+            get
+            {
+                if (MouseEventArgs == null) return ClickType.None;
+                if (MouseEventArgs.Button == MouseButtons.Right) return ClickType.Right;
+                if (MouseEventArgs.Button == MouseButtons.Middle) return ClickType.Middle;
+                return ClickType.Left;
+            }
+        }
     }
 }

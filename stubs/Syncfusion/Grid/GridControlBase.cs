@@ -348,6 +348,8 @@ namespace Syncfusion.Windows.Forms.Grid
         protected virtual void OnSaveCellInfo(GridSaveCellInfoEventArgs e) { if (SaveCellInfo != null) SaveCellInfo(this, e); }
         protected virtual void OnCellClick(GridCellClickEventArgs e) { if (CellClick != null) CellClick(this, e); }
         protected virtual void OnCellDoubleClick(GridCellClickEventArgs e) { if (CellDoubleClick != null) CellDoubleClick(this, e); }
+        /// <summary>Raises CellDoubleClick for a cell as a double click on it would.</summary>
+        public void RaiseCellDoubleClick(int rowIndex, int colIndex, MouseEventArgs e) { OnCellDoubleClick(new GridCellClickEventArgs(rowIndex, colIndex, e)); }
         protected virtual void OnCheckBoxClick(GridCellClickEventArgs e) { if (CheckBoxClick != null) CheckBoxClick(this, e); }
 
         public virtual void OnCurrentCellKeyDown(KeyEventArgs e) { if (CurrentCellKeyDown != null) CurrentCellKeyDown(this, e); }
