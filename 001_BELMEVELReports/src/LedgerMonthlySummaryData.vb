@@ -67,6 +67,11 @@ Imports System.Runtime.Serialization.Formatters.Binary
 
     End Sub
 
+    ''' <summary>The merged monthly rows (DoWork), for a report that is handed this as its data builder.</summary>
+    Public Function GetData() As Object
+        Return DoWork()
+    End Function
+
 #Region "DoWork"
     Public Function DoWork() As Collection.MonthlySummary.MainRow
 

@@ -238,4 +238,39 @@ Public Class ParamLedgerMonthlySummary
     Public Property chkHighLow As Boolean
     Public Property chkNettTrans As Boolean
     Public Property chkPercent As Boolean
+
+    Public Sub New()
+        MyBase.New()
+    End Sub
+
+    ''' <summary>
+    ''' Options for one ledger's monthly summary opened from another report (drill-down). Kept:
+    ''' the ledger, the period (StartDate/EndDate), the percent, closing, high/low and nett
+    ''' switches and getData, the function that builds the data. The other arguments name the
+    ''' way the calling report lays out ledgers (root group, date option, cost centres, headings,
+    ''' consolidation, parent type, decimals) and are kept as given in LayoutArguments.
+    ''' Guess from frmLedgersOfFBTcategory, the only caller.
+    ''' </summary>
+    Public Sub New(ByVal ledgerName As String, ByVal rootGroup As RootPrimaryNames, ByVal fromGroupSummary As Boolean, ByVal title As String, ByVal ledgerID As Integer, ByVal dateOption As DateOption, ByVal fromDate As Date, ByVal toDate As Date, ByVal dateRangeFormat As DateRangeFormat, ByVal showPercent As Boolean, ByVal costType As CostType, ByVal costCentreID As Integer, ByVal showClosingBal As Boolean, ByVal showNettTrans As Boolean, ByVal columnHeader As ColumnHeader, ByVal groupID As Integer, ByVal showHighLowBal As Boolean, ByVal consolidation As ConsolidationState, ByVal showAverage As Boolean, ByVal parentType As LedgerParentType, ByVal getData As Func(Of Object), ByVal decimals As num_Decimals)
+        MyBase.New()
+        Me.LedgerName = ledgerName
+        Me.Title = title
+        Me.LedgerID = ledgerID
+        Me.GroupID = groupID
+        Me.FromGroupSummary = fromGroupSummary
+        Me.StartDate = fromDate
+        Me.EndDate = toDate
+        Me.chkPercent = showPercent
+        Me.chkCloseBal = showClosingBal
+        Me.chkNettTrans = showNettTrans
+        Me.chkHighLow = showHighLowBal
+        Me.chkAverage = showAverage
+        Me.GetData = getData
+        Me.LayoutArguments = New Object() {rootGroup, dateOption, dateRangeFormat, costType, costCentreID, columnHeader, consolidation, parentType, decimals}
+    End Sub
+
+    ''' <summary>Builds the report's data (handed in by a drill-down).</summary>
+    <NonSerialized()> Public GetData As Func(Of Object)
+    ''' <summary>The calling report's layout arguments, as given to the drill-down constructor.</summary>
+    Public Property LayoutArguments As Object()
 End Class

@@ -217,4 +217,13 @@ Public Class frmLedgerMonthlySummary
 
     End Function
 
+    ''' <summary>The report opened on the given options (SetParam still applies them).</summary>
+    Public Sub New(ByVal options As ParamLedgerMonthlySummary)
+        Me.New()
+        Me.Options = options
+    End Sub
+
+    ''' <summary>Whether the report was opened from another report's row (a drill-down).</summary>
+    Public Property IsDrilldown As Boolean
+
 End Class

@@ -403,7 +403,7 @@ Imports Syncfusion.Windows.Forms.Grid
 #Region "IWindowID Implementation"
 
     Public Function GetWindowID() As String Implements IWindowID.GetWindowID
-        Return WindowID.TaxLedgerStatement
+        Return WID.Reports.FBT.LedgersOfFBTCategory
     End Function
 
 #End Region
@@ -466,6 +466,33 @@ Imports Syncfusion.Windows.Forms.Grid
 #Region "BaseForm Overrides"
     Protected Overrides Function GetXML() As String
         Return Nothing
+    End Function
+#End Region
+
+#Region "Row menu"
+    ''' <summary>The right-click menu of a ledger row: drill down into the ledger's monthly summary.</summary>
+    Private WithEvents mnuGridRowDetails As New ContextMenuStrip
+    Private WithEvents mnuDrilldownToVoucher As New ToolStripMenuItem("Drill down") With {.Name = "mnuDrilldownToVoucher"}
+
+    Private Sub ShowShortCutMenu(ByVal menu As ContextMenuStrip)
+        If Not menu.Items.Contains(mnuDrilldownToVoucher) Then menu.Items.Add(mnuDrilldownToVoucher)
+        menu.Show(grd, grd.PointToClient(Cursor.Position))
+    End Sub
+
+    Private Sub mnuDrilldownToVoucher_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuDrilldownToVoucher.Click
+        DrillDown(grd.Row, grd.Col)
+    End Sub
+
+    ''' <summary>The column that names the row's ledger.</summary>
+    Private Function GetSelectedColumn(ByVal rowIndex As Integer) As Int16
+        Return ECOL.LedgerName
+    End Function
+
+    ''' <summary>The name of the group the ledger is under ("" when the ledger is not found).
+    ''' Guess: the ledger master's ParentName.</summary>
+    Private Function GetParentName(ByVal ledgerName As String) As String
+        Dim v As Object = New DBMisc().ExecuteQueryReturnField("SELECT ParentName FROM Ledger WHERE Name = @p0", ledgerName)
+        Return If(v Is Nothing OrElse TypeOf v Is DBNull, "", CStr(v))
     End Function
 #End Region
 End Class

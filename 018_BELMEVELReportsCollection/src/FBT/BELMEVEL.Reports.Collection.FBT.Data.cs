@@ -171,6 +171,16 @@ namespace BELMEVEL.Reports.Collection.FBT
         /// Rows start as null, not as an empty collection, so callers must assign VoucherRows
         /// before adding to it.
         /// </summary>
+        /// <summary>
+        /// The voucher data of one FBT category for a period, to be filled with its rows by the
+        /// report's data builder: a new, empty VoucherData (this library holds rows only and reads
+        /// no database). Guess from frmLedgersOfFBTcategory, the only caller.
+        /// </summary>
+        public static VoucherData GetVoucherData(int categoryID, DateTime fromDate, DateTime toDate)
+        {
+            return new VoucherData();
+        }
+
         public VoucherData()
         {
             this.mVoucherRows = null;
