@@ -294,4 +294,76 @@ Partial Public Class frmColumnarRegister
     End Function
 #End Region
 
+#Region "Row and column lookups, drill-down settings"
+    ''' <summary>What a grid row holds: its nature ("N": a heading/name row, else a data row).</summary>
+    Private Structure RowLookup
+        Public nature As String
+    End Structure
+
+    ''' <summary>What a register column holds: the type of its values (e.g. "A" amount, "Q" quantity).</summary>
+    Private Structure ColLookup
+        Public ValueType As String
+    End Structure
+
+    ''' <summary>The grid rows' natures, by row index.</summary>
+    Private rowLkup As New List(Of RowLookup)
+    ''' <summary>The register columns, by the voucher detail they show.</summary>
+    Private colLkup As New Dictionary(Of String, ColLookup)
+    ''' <summary>The register's values by row and data column (ledger name at (0, 1); ids from column 2).</summary>
+    Private aData(,) As Object
+
+    ''' <summary>What F9 on a cell does: 2 drills down to the voucher of the amount; else nothing.</summary>
+    Public Property IsDrillDownOnF9 As Integer = 2
+    ''' <summary>What a double click does: 2 opens the voucher, 1 the ledger list, else nothing.</summary>
+    Public Property IsDrillDownOnDblClick As Integer = 2
+
+    Private WithEvents mnuEditVoucher As New ToolStripMenuItem("Alter Voucher")
+    Private WithEvents mnuViewVoucher As New ToolStripMenuItem("Display Voucher")
+    Private WithEvents mnuShowLedgerList As New ToolStripMenuItem("Ledger List")
+
+    ''' <summary>Whether the report must be built (it has options to build it with).</summary>
+    Private Function Needtoload() As Boolean
+        Return DisplayOptions IsNot Nothing
+    End Function
+
+    ''' <summary>Whether grid column col shows voucher ids (the data columns after the fixed ones).</summary>
+    Private Function IsIDColumn(ByVal col As Integer) As Boolean
+        Return col > ECOL.VType
+    End Function
+
+    ''' <summary>Whether the user may alter vouchers from this report (the company's window security).</summary>
+    Private Function IsEditAllowed() As Boolean
+        Return App.UserActivityDetails.CheckActValue(GetWindowID()) = -1
+    End Function
+
+    ''' <summary>Makes this report's options the source of what the menus open.</summary>
+    Private Sub SetDisplayOptionSource()
+        Options = DisplayOptions
+    End Sub
+
+    ''' <summary>Runs the drill-down a menu item stands for on the current cell.</summary>
+    Private Sub MainMenuEventHandler(ByVal sender As Object, ByVal e As EventArgs)
+        If sender Is mnuEditVoucher OrElse sender Is mnuViewVoucher OrElse sender Is mnuShowLedgerList Then
+            DrillDown(grd.CurrentCell.RowIndex, grd.CurrentCell.ColIndex)
+        End If
+    End Sub
+
+    ''' <summary>The options the report was given (Options) when they are of the default's type, else the default.</summary>
+    Private Function ReturnParameter(ByVal defaultOptions As Object) As Object
+        If Options IsNot Nothing AndAlso defaultOptions.GetType().IsInstanceOfType(Options) Then Return Options
+        Return defaultOptions
+    End Function
+
+    ''' <summary>Heading rows ("N") are bold; amount cells are right aligned.</summary>
+    Private Sub SetFont(ByVal style As GridStyleInfo, ByVal nature As String, ByVal valueType As String)
+        style.Font.Bold = (nature = "N")
+        If valueType = "A" OrElse valueType = "Q" Then style.HorizontalAlignment = GridHorizontalAlignment.Right
+    End Sub
+
+    ''' <summary>Whether a cell keeps its own looks (data rows of amount or quantity columns).</summary>
+    Private Function SetIndividual(ByVal nature As String, ByVal valueType As String) As Boolean
+        Return nature <> "N" AndAlso (valueType = "A" OrElse valueType = "Q")
+    End Function
+#End Region
+
 End Class

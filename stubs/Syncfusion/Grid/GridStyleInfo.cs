@@ -134,6 +134,8 @@ namespace Syncfusion.Windows.Forms.Grid
         public static implicit operator GridStyleInfo(int value) { return new GridStyleInfo { cellValue = value, ValueOnly = true }; }
         public static implicit operator GridStyleInfo(double value) { return new GridStyleInfo { cellValue = value, ValueOnly = true }; }
         public static implicit operator GridStyleInfo(DBNull value) { return new GridStyleInfo { cellValue = value, ValueOnly = true }; }
+        /// <summary>Whether the cell keeps looks of its own apart from its row and column; stored.</summary>
+        public bool Individual { get; set; }
         /// <summary>The grid row holding this cell (its Cells reach the row's other cells).</summary>
         public GridRowColInfo Row { get { return Owner == null ? null : Owner.Rows[Owner.RowOf(this)]; } }
         /// <summary>The grid (model) holding this cell.</summary>
