@@ -37,6 +37,11 @@ Public Class BaseReports
     ''' <summary>The report's main grid and its grand-total grid, when the designer names them.</summary>
     Protected WithEvents gcBase As GridExtensions.BaseGrid
     Protected WithEvents gcGT As GridExtensions.BaseGrid
+    ''' <summary>The report toolbar's Edit, Column chooser and Settings buttons, which some report
+    ''' designers set up (a guess from those designers: they are declared in none of them).</summary>
+    Friend btnEdit As New Landevel.UI.XpButton
+    Friend cmdColumnChooser As New Landevel.UI.XpButton
+    Friend cmdSetting_New As New Landevel.UI.XpButton
     ''' <summary>Builds the report's data off the screen thread.</summary>
     Protected WithEvents BackgroundReportWorker As New System.ComponentModel.BackgroundWorker
 

@@ -44,6 +44,18 @@ Public Module ReportGlobals
         Return New Date(d.Year, d.Month, Date.DaysInMonth(d.Year, d.Month))
     End Function
 
+    ''' <summary>The recordset the reports open their one-off look-ups in.</summary>
+    Public gRset As New ADODB.Recordset
+    ''' <summary>The open company's settings record (DateFormat ...), set when the company is opened.</summary>
+    Public gRsetCompany As ADODB.Recordset
+
+    ''' <summary>The logged-in user's name.</summary>
+    Public ReadOnly Property gUsername() As String
+        Get
+            Return gUser.FullName
+        End Get
+    End Property
+
     ''' <summary>True when the report options changed and the grid must be rebuilt.</summary>
     Public Change As Boolean
 
@@ -88,7 +100,7 @@ Public Module ReportGlobals
     ''' <summary>The string resource numbered id ("STR" &amp; id in the project's resources);
     ''' Nothing when there is none.</summary>
     Public Function ResString(ByVal id As Integer, Optional ByVal language As Integer = 0) As String
-        Return My.Resources.ResourceManager.GetString("STR" & id)
+        Return My.Resources.Resources.ResourceManager.GetString("STR" & id)
     End Function
 
 End Module

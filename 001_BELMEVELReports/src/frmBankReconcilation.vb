@@ -50,6 +50,32 @@ Partial Public Class frmBankReconcilation
         InitializeComponent()
     End Sub
 
+    ''' <summary>The kind of the row being totalled; GRIDROWORIGINATION marks the row the running
+    ''' credit total starts from (a guess: nothing in the report sets it yet).</summary>
+    Private rowStyle As Integer
+    Private Const GRIDROWORIGINATION As Integer = 1
+
+    ''' <summary>
+    ''' Before the first voucher (no previous date yet) writes the opening balance row, the stored
+    ''' opening amount under debit, and moves datarow below it; later calls write nothing.
+    ''' </summary>
+    Private Sub PutOpeningAmount(ByVal PreviousDate As String, ByRef datarow As Integer)
+        If PreviousDate IsNot Nothing Then Exit Sub
+        With Me.GridControl1
+            If .RowCount < datarow Then .RowCount = datarow
+            .Item(datarow, ECOL.PARTICULARS - 1) = "Opening Balance"
+            .Item(datarow, ECOL.DrAmount - 1) = StoredOpening
+            .Rows(datarow).ReadOnly = True
+        End With
+        datarow += 1
+    End Sub
+
+    ''' <summary>Ends the edit of the grid's current cell and moves the focus to the next control.</summary>
+    Private Sub LoadNextControl(ByVal ctl As Control)
+        If TypeOf ctl Is GridExtensions.DataEntryGrid Then CType(ctl, GridExtensions.DataEntryGrid).CurrentCell.EndEdit()
+        Me.SelectNextControl(ctl, True, True, True, True)
+    End Sub
+
 #Region "Private Methods"
     ''' <summary>
     ''' Looks up the ledger name in mstledger. An ID of "0" returns an empty string without
@@ -93,7 +119,7 @@ Partial Public Class frmBankReconcilation
             DataColumn = 1
 
             ' The first column is shown only to users whose profile allows editing.
-            If Common.User.GetUser(gCompName, gUsername).AllowEdit Then
+            If Common.User.GetUser(gCompanyName, gUsername).AllowEdit Then
                 .Cols.Item(DataColumn).Hidden = False
             Else
                 .Cols.Item(DataColumn).Hidden = True
@@ -177,7 +203,7 @@ Partial Public Class frmBankReconcilation
         Dim iStartCol As Integer
 
         PrepareHeader(dStartrow)
-        FillVouchers(dStartrow, VoucherData.Vouchers)
+        FillVouchers(dStartrow, VoucherData.VoucherRows)
         With Me.GridControl1
             ' RemoveHandler on a handler that is not attached does nothing, so repeated calls are
             ' harmless. After this, leaving the grid no longer runs the base form's CallOnLeave.
