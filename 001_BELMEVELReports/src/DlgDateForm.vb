@@ -135,6 +135,27 @@ End Class
 Public Module DataForPivotTable
     ' this is used by sub-report to show full description of 
     ' the period data is being displayed for
+    ''' <summary>
+    ''' Adds to alTitles the column title of each period of PeriodType from StartDate to EndDate:
+    ''' sPrefix and the period's number from 1 (priod1, priod2 ...), in brackets when bBracket.
+    ''' </summary>
+    Sub SQLTitles(ByVal alTitles As System.Collections.ArrayList, ByVal StartDate As Date, ByVal EndDate As Date, ByVal PeriodType As ENUM_PERIOD, ByVal bBracket As Boolean, ByVal sPrefix As String)
+        Dim d As Date = StartDate
+        Dim i As Integer = 0
+        While d <= EndDate
+            i += 1
+            alTitles.Add(If(bBracket, "[" & sPrefix & i & "]", sPrefix & i))
+            Select Case PeriodType
+                Case ENUM_PERIOD.Daily : d = d.AddDays(1)
+                Case ENUM_PERIOD.Weekly : d = d.AddDays(7)
+                Case ENUM_PERIOD.Monthly : d = d.AddMonths(1)
+                Case ENUM_PERIOD.Quarterly : d = d.AddMonths(3)
+                Case ENUM_PERIOD.HalfYearly : d = d.AddMonths(6)
+                Case Else : d = d.AddYears(1)
+            End Select
+        End While
+    End Sub
+
     Function PivotSQLTitles(ByVal StartDate As Date, ByVal EndDate As Date, ByVal PeriodType As ENUM_PERIOD, _
             Optional ByVal sField As String = "tempAmount") As String
         Dim alTitles As New System.Collections.ArrayList

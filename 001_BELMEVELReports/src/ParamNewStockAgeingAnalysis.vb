@@ -15,7 +15,7 @@ Public Class ParamNewStockAgeingAnalysis
     Public Property ShowAmount As Boolean Implements IParamNewStockAgeingAnalysis.ShowAmount
     Public Property AsonDate As Object
     Public Property Criteria As Object
-    Public Property Item As String
+    Public Property Item As Object
     Public Property ItemGroup As Object
     Public Property SystemQueryAppName As Object
     Public Property SystemQueryGraphs As Object

@@ -77,6 +77,14 @@ Public Module ReportGlobals
         Return New DBMisc().GetDataTableSQL(sql).Rows.Count
     End Function
 
+    ''' <summary>The columns of table's rows that meet the condition (no condition: all rows).
+    ''' top limits the rows (0: no limit).</summary>
+    Public Function SelectDataTable(ByVal top As Integer, ByVal columns As String, ByVal table As String, Optional ByVal condition As String = "") As DataTable
+        Dim sql As String = "SELECT " & If(top > 0, "TOP " & top & " ", "") & columns & " FROM " & table
+        If condition <> "" Then sql &= " WHERE " & condition
+        Return New DBMisc().GetDataTableSQL(sql)
+    End Function
+
     ''' <summary>A reader over the query's rows on the company database; closing it closes its
     ''' connection.</summary>
     Public Function GetRecordsDR(ByVal sql As String) As SqlClient.SqlDataReader

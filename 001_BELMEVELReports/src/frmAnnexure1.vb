@@ -35,6 +35,41 @@ Partial Public Class frmAnnexure1
     ''' </summary>
     Const lStartCol As Integer = ECOL.srno
     Const lBillType As Integer = 1
+    ''' <summary>The include_recon set-up value: whether reconciled entries are left out.</summary>
+    Private varExcludeReconciledEntries As Object
+    ''' <summary>The ledgers FillGrid writes (a DataTable of the query's rows).</summary>
+    Private rsLedger As Object
+    ''' <summary>The per-ledger totals of the grid, reset before a fill.</summary>
+    Private dltotBox() As Decimal
+    Private mgltotBox() As Decimal
+    Private mProgress As Form
+
+    ''' <summary>The small window with a progress bar that FillGrid shows while it writes the ledgers.</summary>
+    Private ReadOnly Property mdlProgress() As Form
+        Get
+            If mProgress Is Nothing OrElse mProgress.IsDisposed Then
+                mProgress = New Form With {.Text = Me.Text, .Size = New Size(300, 60), .StartPosition = FormStartPosition.CenterScreen, .FormBorderStyle = FormBorderStyle.FixedToolWindow, .ShowInTaskbar = False}
+                mProgress.Controls.Add(New ProgressBar With {.Dock = DockStyle.Fill})
+            End If
+            Return mProgress
+        End Get
+    End Property
+
+    ''' <summary>The progress window's bar (percent done).</summary>
+    Private ReadOnly Property mrsProgress() As ProgressBar
+        Get
+            Return CType(mdlProgress.Controls(0), ProgressBar)
+        End Get
+    End Property
+
+    ''' <summary>Adds up the amount of tax paid over the grid's rows and puts the grand total.</summary>
+    Private Sub GetGrandTotalSUm()
+        Dim cAmountOfTaxPaid As Decimal
+        For iRow As Integer = 1 To grd.RowCount
+            cAmountOfTaxPaid += Val(grd.TextMatrix(iRow, ECOL.AmountOfTaxPaid))
+        Next
+        PutGrandTotal(cAmountOfTaxPaid)
+    End Sub
 #End Region
 
     ''' <summary>
@@ -78,7 +113,7 @@ Partial Public Class frmAnnexure1
         On Error GoTo err_Renamed
 
         lPeriod = ReportsCore.Globals.Period
-        varExcludeReconciledEntries = wclMain.GiveValue(BELMEVELConnection, "include_recon")
+        varExcludeReconciledEntries = wclMain.GiveValue(BELMEVELConnection.belmevelDBconn, "include_recon")
 
         ' *** Retrieve only those debtors which have isgroup=0
         cWhere = " Parentid in (12,27) and isgroup = 0"
@@ -101,7 +136,7 @@ Partial Public Class frmAnnexure1
         "select parentid,dbo.cp_getalias(companyid,ledid) as alias,name,ledid,dbo.to_acc_curr(BELMEVELCashPurchases.dbo.get_balance_ledger_period(ledid ,getdate(),1),companyid) as OB,dbo.to_acc_curr(BELMEVELCashPurchases.dbo.get_balance_ledger_period(ledid ,getdate(),2),companyid) as DB,dbo.to_acc_curr(BELMEVELCashPurchases.dbo.get_balance_ledger_period(ledid ,getdate(),3),companyid) as CB,dbo.get_tin_Srcid(companyid,ledid,22) as tin,dbo.get_address_delete(companyid,ledid)as address  " & _
         "from (SELECT  Ledger.LedID,Ledger.Parentid, Ledger.ledCode, Ledger.CompanyID, " & _
         "Ledger.Name " & _
-        "FROM Ledger where ledger.ledid = 189)  BELMEVELCashPurchases.dbo.ledger order by parentid,ledid", BELMEVELConnection)
+        "FROM Ledger where ledger.ledid = 189)  BELMEVELCashPurchases.dbo.ledger order by parentid,ledid", BELMEVELConnection.belmevelDBconn)
 
         sqlDa = New TPPDB.DAL.SqlDataAdapter(sqlCmd)
         sqlDa.Fill(ds, "Ledger")
@@ -191,7 +226,7 @@ err_Renamed:
 
             'ADDRESS
             grd.Col = 3
-            grd.Font.Bold = True
+            grd.Font = New Font(grd.Font, FontStyle.Bold)
             grd.Text = rec.Item("address")
 
             'SR NO

@@ -421,14 +421,14 @@ Partial Public Class frmBankReconcilation
             Me.GridControl1.LastCol = 9
             ' Indices 0-4 are paired with columns 1-5, and 6-8 with 7-9. Index 5 and column 6,
             ' ECOL.Column_Blank, are left out.
-            Me.GridControl1.TextMatrix(0, 0, 1)
-            Me.GridControl1.TextMatrix(0, 1, 2)
-            Me.GridControl1.TextMatrix(0, 2, 3)
-            Me.GridControl1.TextMatrix(0, 3, 4)
-            Me.GridControl1.TextMatrix(0, 4, 5)
-            Me.GridControl1.TextMatrix(0, 6, 7)
-            Me.GridControl1.TextMatrix(0, 7, 8)
-            Me.GridControl1.TextMatrix(0, 8, 9)
+            Me.GridControl1.TextMatrix(0, 0) = 1
+            Me.GridControl1.TextMatrix(0, 1) = 2
+            Me.GridControl1.TextMatrix(0, 2) = 3
+            Me.GridControl1.TextMatrix(0, 3) = 4
+            Me.GridControl1.TextMatrix(0, 4) = 5
+            Me.GridControl1.TextMatrix(0, 6) = 7
+            Me.GridControl1.TextMatrix(0, 7) = 8
+            Me.GridControl1.TextMatrix(0, 8) = 9
 
         Catch ex As Exception
         End Try

@@ -1,0 +1,11 @@
+''' <summary>
+''' The lists of the stock query dialog: account names and the stock items used in the
+''' application, all of them or those used with one account (or stock item); the callers add
+''' " WHERE ac.iDisplayName=..." or " WHERE sti.sDisplayName=..." to the _For queries.
+''' </summary>
+Public Module SQLAppData
+    Public Const gSQLLoadAccountNames As String = "SELECT ac.iDisplayName FROM LEDGER ac ORDER BY ac.iDisplayName"
+    Public Const gSQL_LoadStockItemNames As String = "SELECT sti.sDisplayName FROM tblStockItem sti ORDER BY sti.sDisplayName"
+    Public Const gSQL_LoadStockItemNames_ForAcc As String = "SELECT DISTINCT sti.sDisplayName FROM AccountingAllocations aa INNER JOIN tblStockItem sti ON sti.ID = aa.StockItemsID INNER JOIN LEDGER ac ON ac.ID = aa.LedgerID"
+    Public Const gSQLLoadAccountNames_ForStkI As String = "SELECT DISTINCT ac.iDisplayName FROM AccountingAllocations aa INNER JOIN tblStockItem sti ON sti.ID = aa.StockItemsID INNER JOIN LEDGER ac ON ac.ID = aa.LedgerID"
+End Module
