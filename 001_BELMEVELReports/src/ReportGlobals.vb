@@ -44,6 +44,18 @@ Public Module ReportGlobals
         Return New Date(d.Year, d.Month, Date.DaysInMonth(d.Year, d.Month))
     End Function
 
+    ''' <summary>The recordset the reports open their one-off look-ups in.</summary>
+    Public gRset As New ADODB.Recordset
+    ''' <summary>The open company's settings record (DateFormat ...), set when the company is opened.</summary>
+    Public gRsetCompany As ADODB.Recordset
+
+    ''' <summary>The logged-in user's name.</summary>
+    Public ReadOnly Property gUsername() As String
+        Get
+            Return gUser.FullName
+        End Get
+    End Property
+
     ''' <summary>True when the report options changed and the grid must be rebuilt.</summary>
     Public Change As Boolean
 
@@ -63,6 +75,14 @@ Public Module ReportGlobals
     ''' <summary>The number of rows the query returns on the company database.</summary>
     Public Function GetRecordCount(ByVal sql As String) As Integer
         Return New DBMisc().GetDataTableSQL(sql).Rows.Count
+    End Function
+
+    ''' <summary>The columns of table's rows that meet the condition (no condition: all rows).
+    ''' top limits the rows (0: no limit).</summary>
+    Public Function SelectDataTable(ByVal top As Integer, ByVal columns As String, ByVal table As String, Optional ByVal condition As String = "") As DataTable
+        Dim sql As String = "SELECT " & If(top > 0, "TOP " & top & " ", "") & columns & " FROM " & table
+        If condition <> "" Then sql &= " WHERE " & condition
+        Return New DBMisc().GetDataTableSQL(sql)
     End Function
 
     ''' <summary>A reader over the query's rows on the company database; closing it closes its
@@ -88,7 +108,7 @@ Public Module ReportGlobals
     ''' <summary>The string resource numbered id ("STR" &amp; id in the project's resources);
     ''' Nothing when there is none.</summary>
     Public Function ResString(ByVal id As Integer, Optional ByVal language As Integer = 0) As String
-        Return My.Resources.ResourceManager.GetString("STR" & id)
+        Return My.Resources.Resources.ResourceManager.GetString("STR" & id)
     End Function
 
     ''' <summary>The short name (symbol) of the company's base currency, shown in amount captions.</summary>
