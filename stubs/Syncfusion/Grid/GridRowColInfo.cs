@@ -48,8 +48,6 @@ namespace Syncfusion.Windows.Forms.Grid
         public string DataMember { get; set; }
         /// <summary>False makes the column's cells read-only.</summary>
         public bool AllowEdit { get; set; }
-        /// <summary>True makes the row's (column's) cells read-only: the opposite of AllowEdit.</summary>
-        public bool ReadOnly { get { return !AllowEdit; } set { AllowEdit = !value; } }
         /// <summary>The pick list offered in the column.</summary>
         public StringCollection LookUp { get; } = new StringCollection();
         public object Tag { get; set; }
