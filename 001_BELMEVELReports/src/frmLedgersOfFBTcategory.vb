@@ -489,9 +489,9 @@ Imports Syncfusion.Windows.Forms.Grid
     End Function
 
     ''' <summary>The name of the group the ledger is under ("" when the ledger is not found).
-    ''' Guess: the ledger master's ParentName.</summary>
+    ''' (LEDGER.ParentID is the [Group] it is under.)</summary>
     Private Function GetParentName(ByVal ledgerName As String) As String
-        Dim v As Object = New DBMisc().ExecuteQueryReturnField("SELECT ParentName FROM Ledger WHERE Name = @p0", ledgerName)
+        Dim v As Object = New DBMisc().ExecuteQueryReturnField("SELECT g.Name FROM LEDGER l INNER JOIN [Group] g ON g.GroupID = l.ParentID WHERE l.Name = @p0", ledgerName)
         Return If(v Is Nothing OrElse TypeOf v Is DBNull, "", CStr(v))
     End Function
 #End Region
