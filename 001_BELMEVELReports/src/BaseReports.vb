@@ -37,6 +37,11 @@ Public Class BaseReports
     ''' <summary>The report's main grid and its grand-total grid, when the designer names them.</summary>
     Protected WithEvents gcBase As GridExtensions.BaseGrid
     Protected WithEvents gcGT As GridExtensions.BaseGrid
+    ''' <summary>The report toolbar's Edit, Column chooser and Settings buttons, which some report
+    ''' designers set up (a guess from those designers: they are declared in none of them).</summary>
+    Friend btnEdit As New Landevel.UI.XpButton
+    Friend cmdColumnChooser As New Landevel.UI.XpButton
+    Friend cmdSetting_New As New Landevel.UI.XpButton
     ''' <summary>Builds the report's data off the screen thread.</summary>
     Protected WithEvents BackgroundReportWorker As New System.ComponentModel.BackgroundWorker
 
@@ -47,6 +52,20 @@ Public Class BaseReports
     Protected FormLoading As Boolean
     ''' <summary>Whether the report is shown again after it is printed.</summary>
     Public ShowReportOnPrint As Boolean
+
+    ''' <summary>The font the report's grids are drawn in: the window's own font.</summary>
+    Protected ReadOnly Property AppearanceFont() As Font
+        Get
+            Return Font
+        End Get
+    End Property
+
+    ''' <summary>Stretches the report's grids to the width of what holds them after the window is resized.</summary>
+    Protected Sub ResizeControls()
+        For Each grid As GridControl In GetMultiGridControl()
+            grid.Width = grid.Parent.ClientSize.Width - grid.Left
+        Next
+    End Sub
 
     ''' <summary>Sets the window's height, given in twips (15 to a pixel).</summary>
     Protected Sub SetHeight(ByVal twips As Integer)
@@ -83,6 +102,24 @@ Public Class BaseReports
         style.HorizontalAlignment = GridHorizontalAlignment.Right
         Return style
     End Function
+
+    ''' <summary>The number in a cell of the report's main grid.</summary>
+    Protected Property Float(ByVal rowIndex As Integer, ByVal colIndex As Integer) As Double
+        Get
+            Return Val(gcBase(rowIndex, colIndex).CellValue)
+        End Get
+        Set(ByVal value As Double)
+            gcBase(rowIndex, colIndex).CellValue = value
+        End Set
+    End Property
+
+    ''' <summary>Shows again every row of the main grid that a collapsed (plus) row had hidden.</summary>
+    Protected Sub ExpandAll()
+        If gcBase Is Nothing Then Return
+        For r As Integer = 1 To gcBase.RowCount
+            gcBase.Model.Rows(r).Hidden = False
+        Next
+    End Sub
 
     ''' <summary>Lines the totals grid's columns up with the main grid's.</summary>
     Protected Sub FormatGrid()
@@ -132,6 +169,78 @@ Public Class BaseReports
     End Sub
 
     Protected Overridable Sub DrillDown(ByVal rowIndex As Integer, ByVal colIndex As Integer)
+    End Sub
+
+    ''' <summary>Opens the report the options are for (ParamX opens report X) over those options.</summary>
+    Protected Sub DrillDown(ByVal options As Object)
+        Call New ReportsFactory().ShowReport(options.GetType().Name.Substring(5), options)
+    End Sub
+
+    ''' <summary>Makes the window count as left (no longer active) when another window is activated.</summary>
+    Protected Sub SetHandler()
+        AddHandler Deactivate, AddressOf CallOnLeave
+    End Sub
+
+    ''' <summary>Puts the options' captions on the report's columns; a report with captions to map overrides it.</summary>
+    Protected Overridable Sub MapText()
+    End Sub
+
+    ''' <summary>The ID of the window (its entry in WID); a report's GetWindowID returns it.</summary>
+    Public Property WindowID() As String
+
+    ''' <summary>Shows title as the window's caption and keeps it as the report's title.</summary>
+    Protected Sub SetHeader(ByVal title As String)
+        ReportTitle = title
+        Text = title
+    End Sub
+
+    ''' <summary>Sets the report's controls up: its first grid becomes the one the user works in.</summary>
+    Protected Sub InitFormControls()
+        Dim grids As GridControl() = GetMultiGridControl()
+        If grids.Length > 0 Then ExGridInitialize(grids(0))
+    End Sub
+
+    ''' <summary>Lays the working grid out again for the options (from row on, starting at column startCol) and redraws it.</summary>
+    Protected Sub ChangeGrid(ByVal options As GridExtensions.IMyGridHelper, Optional ByRef row As Integer = 0, Optional ByVal startCol As Integer = 1)
+        If ActiveGrid IsNot Nothing Then ActiveGrid.Refresh()
+    End Sub
+
+    ''' <summary>Whether the box holds a date.</summary>
+    Protected Shared Function CheckDate(ByVal box As TextBox) As Boolean
+        Return IsDate(box.Text)
+    End Function
+
+    ''' <summary>Whether text holds something other than blanks.</summary>
+    Protected Shared Function CheckText(ByVal text As String) As Boolean
+        Return text.Trim() <> ""
+    End Function
+
+    ''' <summary>Runs a statement that changes the company database; returns the rows it touched.</summary>
+    Protected Shared Function ExecDMLCommand(ByVal sql As String) As Integer
+        Return SQLHelper.ExecuteNonQuery(sql)
+    End Function
+
+    ''' <summary>The filters put on the report's columns (column, condition, values).</summary>
+    Protected ReadOnly FilteredColumns As New ColumnFilterCollection
+
+    ''' <summary>Whether the keys that jump to the grid's last (first) row may move there; set by the designers, stored.</summary>
+    Protected IsMoveLastRowAllowed As Boolean = True
+    Protected IsMoveFirstRowAllowed As Boolean = True
+
+    ''' <summary>The grid the user works in.</summary>
+    Protected Function GetCurrentGrid() As GridControl
+        Return ActiveGrid
+    End Function
+
+    ''' <summary>Shows another report window beside this one (in the same main window).</summary>
+    Protected Sub ShowForm(ByVal frm As Form)
+        frm.MdiParent = MdiParent
+        frm.Show()
+    End Sub
+
+    ''' <summary>Fits the report's grids to the window again.</summary>
+    Protected Sub ResizeReport()
+        ResizeControls()
     End Sub
 
     ''' <summary>The report's period as printed above it.</summary>

@@ -13,6 +13,7 @@ Public Module ReportCaptions
     Public Const mlstrRefNo As String = "Ref. No."
     Public Const mlstrTotalDays As String = "Days"
     Public Const mlstrNature As String = "Nature"
+    Public Const mstrCreditNoteOS As String = "Credit Note Outstanding"
 
     ''' <summary>The heading of the column named key (the key itself when it has no other heading).</summary>
     Public Function getColumnHeader(ByVal key As String) As String

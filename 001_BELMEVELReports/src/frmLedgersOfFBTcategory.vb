@@ -146,7 +146,7 @@ Imports Syncfusion.Windows.Forms.Grid
             Customize()
 
             ' Fill Grid
-            FillRows(data.Rows)
+            FillRows(data.VoucherRows)
             PutGrandTotal(data)
         End With
 	End Sub
@@ -175,11 +175,11 @@ Imports Syncfusion.Windows.Forms.Grid
                 For Each row As Collection.FBT.VoucherRow In rows
 
                     rowIndex = rowIndex + 1
-                    If currLedger = row.LedgerName Then
+                    If currLedger = row.Particulars Then
 
                         .Item(rowIndex, ECOL.LedgerName).Text = ""
                     Else
-                        currLedger = row.LedgerName
+                        currLedger = row.Particulars
                         .Item(rowIndex, ECOL.LedgerName).Text = currLedger
                     End If
                     PutCurrencyFormat(grd.Item(rowIndex, ECOL.ExpenditureAmount)).CellValue = row.ExpenditureAmount
@@ -230,15 +230,15 @@ Imports Syncfusion.Windows.Forms.Grid
             .Item(0, ECOL.TotalTax).Font.Bold = True
 
 			rowIndex = 1
-            PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.ExpenditureAmount)).CellValue = data.ExpenditureAmount
-            PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.AmountRecovered)).CellValue = data.AmountRecovered
-            PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.NettExpenditure)).CellValue = data.NettExpenditure
-            PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.ValueOfFringe)).CellValue = data.ValueOfFringe
-            PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.FBT)).CellValue = data.FBT
+            PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.ExpenditureAmount)).CellValue = data.TotalExpenditureAmount
+            PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.AmountRecovered)).CellValue = data.TotalAmountRecovered
+            PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.NettExpenditure)).CellValue = data.TotalNettExpenditure
+            PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.ValueOfFringe)).CellValue = data.TotalValueOfFringe
+            PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.FBT)).CellValue = data.FringeBenifitTax
             PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.Surcharge)).CellValue = data.Surcharge
             PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.EducationCess)).CellValue = data.EducationCess
             PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.AddlEducationCess)).CellValue = data.AddlEducationCess
-            PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.TotalTax)).CellValue = data.TotalTax
+            PutCurrencyFormat(grdGT.Item(rowIndex, ECOL.TotalTax)).CellValue = data.TotalTaxPayable
 
             .Refresh()
             .Redraw = True
@@ -403,7 +403,7 @@ Imports Syncfusion.Windows.Forms.Grid
 #Region "IWindowID Implementation"
 
     Public Function GetWindowID() As String Implements IWindowID.GetWindowID
-        Return WindowID.TaxLedgerStatement
+        Return WID.Reports.FBT.LedgersOfFBTCategory
     End Function
 
 #End Region
@@ -466,6 +466,33 @@ Imports Syncfusion.Windows.Forms.Grid
 #Region "BaseForm Overrides"
     Protected Overrides Function GetXML() As String
         Return Nothing
+    End Function
+#End Region
+
+#Region "Row menu"
+    ''' <summary>The right-click menu of a ledger row: drill down into the ledger's monthly summary.</summary>
+    Private WithEvents mnuGridRowDetails As New ContextMenuStrip
+    Private WithEvents mnuDrilldownToVoucher As New ToolStripMenuItem("Drill down") With {.Name = "mnuDrilldownToVoucher"}
+
+    Private Sub ShowShortCutMenu(ByVal menu As ContextMenuStrip)
+        If Not menu.Items.Contains(mnuDrilldownToVoucher) Then menu.Items.Add(mnuDrilldownToVoucher)
+        menu.Show(grd, grd.PointToClient(Cursor.Position))
+    End Sub
+
+    Private Sub mnuDrilldownToVoucher_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuDrilldownToVoucher.Click
+        DrillDown(grd.Row, grd.Col)
+    End Sub
+
+    ''' <summary>The column that names the row's ledger.</summary>
+    Private Function GetSelectedColumn(ByVal rowIndex As Integer) As Int16
+        Return ECOL.LedgerName
+    End Function
+
+    ''' <summary>The name of the group the ledger is under ("" when the ledger is not found).
+    ''' (LEDGER.ParentID is the [Group] it is under.)</summary>
+    Private Function GetParentName(ByVal ledgerName As String) As String
+        Dim v As Object = New DBMisc().ExecuteQueryReturnField("SELECT g.Name FROM LEDGER l INNER JOIN [Group] g ON g.GroupID = l.ParentID WHERE l.Name = @p0", ledgerName)
+        Return If(v Is Nothing OrElse TypeOf v Is DBNull, "", CStr(v))
     End Function
 #End Region
 End Class

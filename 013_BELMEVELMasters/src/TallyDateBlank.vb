@@ -13,6 +13,8 @@ Namespace Global.BELMEVEL.UI.Controls
         End Enum
 
         Public Shadows Property NullValue() As Date
+        ''' <summary>Whether the date drops down a calendar; stored.</summary>
+        Public Property IsCalendar() As Boolean
         ''' <summary>Input mask and selected entry as the designer and saved options set them (stored).</summary>
         Public Property Mask() As String
         Public Property SelectedIndex() As Integer

@@ -69,6 +69,11 @@ namespace Syncfusion.Windows.Forms.Grid
         // ---- model pass-through ----
         [Browsable(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
         public GridModel Model { get { return model; } }
+        /// <summary>The horizontal and vertical scroll bars' extra buttons (stored only).</summary>
+        [Browsable(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+        public ScrollBarCustomDraw GridHScrollBar { get; } = new ScrollBarCustomDraw();
+        [Browsable(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+        public ScrollBarCustomDraw GridVScrollBar { get; } = new ScrollBarCustomDraw();
         [Browsable(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
         public GridCurrentCell CurrentCell { get { return model.CurrentCell; } }
         [Browsable(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
@@ -349,6 +354,8 @@ namespace Syncfusion.Windows.Forms.Grid
         protected virtual void OnSaveCellInfo(GridSaveCellInfoEventArgs e) { if (SaveCellInfo != null) SaveCellInfo(this, e); }
         protected virtual void OnCellClick(GridCellClickEventArgs e) { if (CellClick != null) CellClick(this, e); }
         protected virtual void OnCellDoubleClick(GridCellClickEventArgs e) { if (CellDoubleClick != null) CellDoubleClick(this, e); }
+        /// <summary>Raises CellDoubleClick for a cell as a double click on it would.</summary>
+        public void RaiseCellDoubleClick(int rowIndex, int colIndex, MouseEventArgs e) { OnCellDoubleClick(new GridCellClickEventArgs(rowIndex, colIndex, e)); }
         protected virtual void OnCheckBoxClick(GridCellClickEventArgs e) { if (CheckBoxClick != null) CheckBoxClick(this, e); }
 
         public virtual void OnCurrentCellKeyDown(KeyEventArgs e) { if (CurrentCellKeyDown != null) CurrentCellKeyDown(this, e); }

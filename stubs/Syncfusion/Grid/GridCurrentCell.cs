@@ -17,6 +17,8 @@ namespace Syncfusion.Windows.Forms.Grid
         public bool HasCurrentCell { get { return RowIndex > 0 || ColIndex > 0; } }
         public GridRangeInfo Range { get { return GridRangeInfo.Cell(RowIndex, ColIndex); } }
         public GridStyleInfo Info { get { return model[RowIndex, ColIndex]; } }
+        /// <summary>The style of the current cell (Info), under the name the report screens use.</summary>
+        public GridStyleInfo Parent { get { return Info; } }
         public CollapsingStateStyleInfo CollapsingState { get; private set; }
         public bool IsEditing { get { return Grid != null && Grid.IsEditing; } }
         public GridCellRendererBase Renderer { get { return Grid == null ? null : Grid.TextRenderer; } }
@@ -30,6 +32,8 @@ namespace Syncfusion.Windows.Forms.Grid
             return true;
         }
 
+        /// <summary>Leaves the grid with no current cell.</summary>
+        public void ResetCurrentCell() { MoveTo(-1, -1); }
         public void Activate() { if (Grid != null) Grid.MoveCurrentCell(RowIndex, ColIndex, true); }
         public void StartEdit() { if (Grid != null) Grid.BeginEdit(null); }
         /// <summary>Saves the text being edited into the cell and ends editing.</summary>

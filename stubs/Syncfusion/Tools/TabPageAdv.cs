@@ -21,7 +21,7 @@ namespace Syncfusion.Windows.Forms.Tools
         public bool ShowToolTip { get; set; }
         /// <summary>The tab's tooltip text (stored).</summary>
         public string ToolTip { get; set; }
-        public Size TabItemSize { get; set; }
+        public SizeF TabItemSize { get; set; }
         public bool TabPageAutoScroll { get; set; }
         public bool ThemesEnabled { get; set; }
     }
