@@ -15,5 +15,7 @@ namespace GridExtensions
         public bool AllowPrintRowRange { get; set; }
         public bool AutoScroll { get; set; }
         public bool PrintWithBestFit { get; set; }
+        /// <summary>How the cells look (stored).</summary>
+        public GridCellAppearance CellAppearance { get; } = new GridCellAppearance();
     }
 }
