@@ -120,6 +120,18 @@ Imports bp = BELMEVEL.BusinessParty
     Private Function CashSummaryNew() As Recordset
         Return Nothing
     End Function
+
+    ''' <summary>
+    ''' The profit or loss booked before the period starts (income less expenses of the
+    ''' company's transactions dated before PeriodStartDate), which opens the cash column.
+    ''' </summary>
+    Private Function CalculateProfitLoss() As Decimal
+        Dim value As Object = New DBMisc().ExecuteQueryReturnField( _
+            "SELECT ISNULL(SUM(bt.Cr_Amount - bt.Dr_Amount), 0) FROM ACTransaction bt INNER JOIN ACMaster bm ON bt.AcMasterKey = bm.AcMasterKey " & _
+            "WHERE bm.MasterType IN ('I', 'E') AND bt.TransactionDate < @p0", Options.PeriodStartDate)
+        If value Is Nothing OrElse IsDBNull(value) Then Return 0D
+        Return CDec(value)
+    End Function
 #End Region
 
 #Region "Generates DS for the report"

@@ -448,6 +448,13 @@ Public Class ParamProfitLoss
         MyBase.Reset()
     End Sub
 
+    ''' <summary>
+    ''' The profit and loss figures for options. No builder fills them from the ledgers yet (there
+    ''' is none in the project), so the data comes back empty.
+    ''' </summary>
+    Public Shared Function DisplayPL(ByVal options As ParamProfitLoss) As Collection.BalanceSheet.Data
+        Return New Collection.BalanceSheet.Data
+    End Function
 End Class
 
 #End Region

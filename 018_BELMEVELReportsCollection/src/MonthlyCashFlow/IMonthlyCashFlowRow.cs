@@ -14,6 +14,11 @@ namespace BELMEVEL.Reports.Collection.MonthlyCashFlow
         string Particulars { get; set; }
         DateTime RangeMax { get; set; }
         DateTime RangeMin { get; set; }
+        string ColumnID { get; set; }
+        DateTime StartDate { get; set; }
+        decimal CLCash { get; set; }
+        decimal CLBank { get; set; }
+        DebitCreditRow GrandTotal { get; }
         string ToString();
     }
 	#endregion

@@ -55,6 +55,32 @@ namespace BELMEVEL.Reports.Collection.MonthlyCashFlow
         }
         #endregion
 
+        /// <summary>Opening and closing cash and bank balances of the report's period.</summary>
+        public decimal OpCash { get; set; }
+        public decimal OpBank { get; set; }
+        public decimal CLCash { get; set; }
+        public decimal CLBank { get; set; }
+        /// <summary>The period (week or day) rows of the new cash flow build.</summary>
+        public MonthlyCashFlowRowCollection MonthDetails { get; } = new MonthlyCashFlowRowCollection();
+        /// <summary>Inflow, outflow and net of the whole report.</summary>
+        public DebitCreditRow GrandTotal { get; } = new DebitCreditRow();
+
+        /// <summary>The balances, the grand total and each period row as XML.</summary>
+        public string GetXml()
+        {
+            var x = new System.Xml.Linq.XElement("MonthlyCashFlow",
+                new System.Xml.Linq.XAttribute("OpCash", OpCash), new System.Xml.Linq.XAttribute("OpBank", OpBank),
+                new System.Xml.Linq.XAttribute("CLCash", CLCash), new System.Xml.Linq.XAttribute("CLBank", CLBank),
+                new System.Xml.Linq.XAttribute("Inflow", GrandTotal._Inflow), new System.Xml.Linq.XAttribute("Outflow", GrandTotal._Outflow),
+                new System.Xml.Linq.XAttribute("Net", GrandTotal._Net));
+            foreach (IMonthlyCashFlowRow r in MonthDetails)
+                x.Add(new System.Xml.Linq.XElement("Period",
+                    new System.Xml.Linq.XAttribute("ColumnID", r.ColumnID ?? ""), new System.Xml.Linq.XAttribute("StartDate", r.StartDate),
+                    new System.Xml.Linq.XAttribute("Inflow", r.Inflow), new System.Xml.Linq.XAttribute("Outflow", r.OutFlow),
+                    new System.Xml.Linq.XAttribute("CLCash", r.CLCash), new System.Xml.Linq.XAttribute("CLBank", r.CLBank)));
+            return x.ToString();
+        }
+
         /// <summary>
         /// The averages and the row collection are left out of the text. Decimals use current
         /// culture formatting.

@@ -62,6 +62,14 @@ namespace BELMEVEL.Reports.Collection.MonthlyCashFlow
             get { return mRangeMin; }
             set { mRangeMin = value; }
         }
+        /// <summary>The period's column key (W_start_end for a week) and its first day.</summary>
+        public string ColumnID { get; set; }
+        public DateTime StartDate { get; set; }
+        /// <summary>Closing cash and bank balances at the period's end.</summary>
+        public decimal CLCash { get; set; }
+        public decimal CLBank { get; set; }
+        /// <summary>Inflow, outflow and net up to this period.</summary>
+        public DebitCreditRow GrandTotal { get; } = new DebitCreditRow();
         #endregion
 
         #region Casting

@@ -29,6 +29,20 @@ namespace BELMEVEL.Reports.Collection.MonthlyFundFlow
 		{
 		}
 
+		/// <summary>The account code (Cash, Bank ...) the balances belong to.</summary>
+		public int FCode { get; set; }
+		/// <summary>Opening and closing balances, opening and closing stock value and the change
+		/// in stock of the period.</summary>
+		public decimal OpeningBalance { get; set; }
+		public decimal ClosingBalance { get; set; }
+		public decimal OpStockValue { get; set; }
+		public decimal ClStockValue { get; set; }
+		public decimal StockChange { get; set; }
+		/// <summary>The period (week or day) rows of the new fund flow build.</summary>
+		public MonthlyFundFlowRowCollection MonthDetails { get; } = new MonthlyFundFlowRowCollection();
+		/// <summary>The totals of the whole report (net flow, opening and closing balance).</summary>
+		public MonthlyFundFlowRow GrandTotal { get; } = new MonthlyFundFlowRow();
+
 		public decimal OpeningTotal
 		{
 			get { return mOpeningTotal; }
