@@ -85,11 +85,12 @@ Public Module ReportGlobals
         Return New DBMisc().GetDataTableSQL(sql)
     End Function
 
-    ''' <summary>A reader over the query's rows on the company database; closing it closes its
-    ''' connection.</summary>
-    Public Function GetRecordsDR(ByVal sql As String) As SqlClient.SqlDataReader
+    ''' <summary>A reader over the query's rows on the company database (sorted by orderBy when
+    ''' given); closing it closes its connection.</summary>
+    Public Function GetRecordsDR(ByVal sql As String, Optional ByVal orderBy As String = "") As SqlClient.SqlDataReader
         Dim cn As New SqlClient.SqlConnection(SqlClientConnectionString(GetDatabase()))
         cn.Open()
+        If orderBy <> "" Then sql &= " ORDER BY " & orderBy
         Return New SqlClient.SqlCommand(sql, cn).ExecuteReader(CommandBehavior.CloseConnection)
     End Function
 

@@ -16,6 +16,29 @@ Imports DRADEREL
 
     End Sub
 
+    ''' <summary>The ledger sales receipts are booked to (company setting SalesReceiptLedgerID; a
+    ''' guess at the setting), which the CST details tell apart.</summary>
+    Private ReadOnly Property sGSalesReceipt() As Integer
+        Get
+            Return CInt(Val(gCompanyStringSettings.GetSetting("SalesReceiptLedgerID")))
+        End Get
+    End Property
+
+    ''' <summary>The voucher's details (TransactionDetails) as an HTML table, one row each.</summary>
+    Private Function GetTransactionDetails(ByVal vouchersID As Integer) As StringBuilder
+        Dim html As New StringBuilder("<table style=""width:100%"">" & vbCrLf)
+        For Each r As DataRow In New TransactionDetails(vouchersID).GetTransactionDetails().Rows
+            html.Append("<tr><td>" & System.Net.WebUtility.HtmlEncode(CStr(r(0))) & "</td><td>" & System.Net.WebUtility.HtmlEncode(r(1).ToString) & "</td></tr>" & vbCrLf)
+        Next
+        html.Append("</table>" & vbCrLf)
+        Return html
+    End Function
+
+    ''' <summary>A stock voucher's details, with the voucher's transaction history beneath.</summary>
+    Private Function GetStockTransactionDetails(ByVal vouchersID As Integer) As StringBuilder
+        Return GetTransactionDetails(vouchersID).Append(GetHistory(vouchersID))
+    End Function
+
     Public Function GetHistory(ByVal VouchersID As Integer)
 
         mVouchersID = VouchersID
@@ -79,7 +102,7 @@ Imports DRADEREL
         Dim countsql As String = "SELECT  *  FROM     Sales RIGHT OUTER JOIN    tblVouchers ON Sales.VouchersID = tblVouchers.VouchersID" & vbCrLf & _
                                 " WHERE   (tblVouchers.VoucherTypesID<>" & ClauseType.Sales_Order & ") and (Sales.RefNo = '" & safeOrderNo & "' ) AND (Sales.StockItemID = " & stockItemID & ") AND (Sales.Quantity > 0)  and used=1"
         sb.Append(vbCrLf & "<table cellpadding=0 cellspacing=0 style=""width:100%"" ><tr><td style=""font-weight:bold;font-size:1.2em"">Outstanding</td><td style=""text-align:right""><img src=""images/expand.gif"" title=""Expand/Collapse Transaction Item "" /></td></tr></table>" & vbCrLf)
-        Dim irc As Integer = BELMEVEL.DAL.GetRecordCount(countsql)
+        Dim irc As Integer = GetRecordCount(countsql)
         If irc = 0 Then
             sb.Append(vbCrLf & "<div >" & vbCrLf)
             sb.Append(vbCrLf & "<table style=""width:100%"" ><tr><td style=""width:100px"">&nbsp;</td><td style=""width:217px"">Opening</td><td align=""right"" style=""width:100px"">" & FormatNumber(sales.Items.Qty, 2, , 0, 0) & "</td></tr>" & vbCrLf)
@@ -194,7 +217,7 @@ Imports DRADEREL
         sql &= " and tblVouchers.VoucherTypesID =" & ClauseType.Sales_Invoice
         sql &= " and tblVouchers.VoucherDate>='" & startDate.ToString("MM-dd-yyyy") & "' and tblVouchers.VoucherDate<='" & endDate.ToString("MM-dd-yyyy") & "'"
 
-        Dim irc As Integer = BELMEVEL.DAL.GetRecordCount(sql)
+        Dim irc As Integer = GetRecordCount(sql)
         Dim cntr As Integer = 0
         Dim ledgerWise As Double = 0.0
         Dim ledgerWiseStr As String = "uknown"
@@ -240,7 +263,7 @@ Imports DRADEREL
         sb.Append("</tr>" & vbCrLf)
 
 
-        Dim sd As System.Data.SqlClient.SqlDataReader = BELMEVEL.DAL.GetRecordsDR(sql, "tblVouchers.VouchersID")
+        Dim sd As System.Data.SqlClient.SqlDataReader = GetRecordsDR(sql, "tblVouchers.VouchersID")
         While sd.Read()
 
             voucherAmount = CType(sd.Item("VoucherAmount"), Double)
@@ -347,7 +370,7 @@ Imports DRADEREL
             End If
             sql = "tblTwosidedData.LedgerID=" & CSTLedgerID
             sql &= " and tblVouchers.RefNo='" & vouchersID1 & "'"
-            Dim sdfo As System.Data.SqlClient.SqlDataReader = BELMEVEL.DAL.GetRecordsDR(sql, "tblVouchers.VouchersID")
+            Dim sdfo As System.Data.SqlClient.SqlDataReader = GetRecordsDR(sql, "tblVouchers.VouchersID")
             Dim tempValue As Double = 0.0
             While sdfo.Read()
                 If sdfo.Item("LedgerId") = CSTLedgerID Then

@@ -20,6 +20,24 @@ Public Class InvoiceVoucher
 
 #Region "Properties"
 
+    ''' <summary>How the receipt or invoice refers to its bills (new reference, advance, on account ...).</summary>
+    Public Property RefType As Integer
+    ''' <summary>The bank or cash ledger a receipt's cheque is drawn on.</summary>
+    Public Property ChequeLedgerID As Integer
+
+    ''' <summary>The voucher's item lines (one per inventory allocation); RefNumber is left empty.</summary>
+    Public ReadOnly Property Items() As List(Of Item)
+        Get
+            Dim list As New List(Of Item)
+            If mLIST_INVENTORYALLOCATIONS IsNot Nothing Then
+                For Each a As BELMEVEL.IInventoryAllocation In mLIST_INVENTORYALLOCATIONS
+                    list.Add(New Item With {.StockItemID = a.StockItemID, .StockItemName = a.StockItemName})
+                Next
+            End If
+            Return list
+        End Get
+    End Property
+
     ''' <summary>
     ''' Read-only: callers can change the list's contents but cannot replace the list itself.
     ''' </summary>

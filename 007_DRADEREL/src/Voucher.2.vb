@@ -1882,6 +1882,13 @@ Public Overrides Sub Delete() Implements IVoucher.Delete
     ''' Maps a voucher type ID to its short code, or to "" when the ID is not listed. The label
     ''' overload ends here for any name it does not list itself.
     ''' </summary>
+    ''' <summary>The short code of the voucher's type (JVL, CVL ...).</summary>
+    Public ReadOnly Property VoucherTypeAbbrevation() As String
+        Get
+            Return GetVoucherTypeAbbr(Me.VoucherTypeID)
+        End Get
+    End Property
+
     Private Overloads Function GetVoucherTypeAbbr(ByVal ID As Integer) As String
         ' Cases are checked top to bottom and the first match wins. If two views ever report the
         ' same VoucherType, the earlier line sets the code.

@@ -92,6 +92,22 @@ Imports Extension
     End Function
 #End Region
 
+
+    ''' <summary>The tracking number (delivery note / receipt note) the voucher's goods move under.</summary>
+    Public Property TrackingNumber As String
+
+    ''' <summary>The voucher's item lines (one per inventory allocation); RefNumber is left empty.</summary>
+    Public ReadOnly Property Items() As List(Of Item)
+        Get
+            Dim list As New List(Of Item)
+            If aInventoryAllocations IsNot Nothing Then
+                For Each a As IInventoryAllocation In aInventoryAllocations
+                    list.Add(New Item With {.StockItemID = a.StockItemID, .StockItemName = a.StockItemName})
+                Next
+            End If
+            Return list
+        End Get
+    End Property
 End Class
 
 ''' <summary>
