@@ -19,6 +19,16 @@ Public Class BaseReports
     Public Property AllowDragDrop() As Boolean
     ''' <summary>Whether the customize dialog applies its changes to the report as they are made.</summary>
     Public Property ShowReportOnDialogChange() As Boolean
+    ''' <summary>The report was opened from a menu item (not from another report).</summary>
+    Public Property MenuItem() As Boolean
+    ''' <summary>Where the report was opened from (a voucher or another report); handed on to its options.</summary>
+    Public Property Source() As Object
+    ''' <summary>Order reports: show goods delivered but not yet posted.</summary>
+    Public Property DeliveredNotPosted() As Boolean
+    ''' <summary>Order reports: pick the bill of materials of the ordered items.</summary>
+    Public Property PickBom() As Boolean
+    ''' <summary>The id of the control (row) the report was drilled into from, handed to the detail window.</summary>
+    Public Property ControlID() As Integer
     ''' <summary>The grid the user works in; the first grid of the report when none was set.</summary>
     Public Property ActiveGrid() As GridControl
         Get
@@ -193,6 +203,123 @@ Public Class BaseReports
     ''' <summary>Shows the wait cursor while the report is being built, the default one after.</summary>
     Public Sub ShowWaitCursor(ByVal bShow As Boolean)
         Me.Cursor = If(bShow, Cursors.WaitCursor, Cursors.Default)
+    End Sub
+
+    ''' <summary>Puts the default cursor back once the report is built.</summary>
+    Protected Sub EndWaitCursor()
+        ShowWaitCursor(False)
+    End Sub
+
+    ''' <summary>Drill-down from the grid is allowed.</summary>
+    Protected DrilldownEnable As Boolean = True
+    ''' <summary>True only while the base drill-down runs for a column past the grid's last one.</summary>
+    Protected enableDrillDown As Boolean
+    ''' <summary>True while the window is being resized, so scroll handlers ignore the columns it moves.</summary>
+    Protected eResizing As Boolean
+    ''' <summary>True while the grid is being refilled, so scroll handlers ignore the columns it moves.</summary>
+    Protected RefreshGrid As Boolean
+    ''' <summary>True while the customize dialog is changing the grid.</summary>
+    Protected GridCustomize As Boolean
+    ''' <summary>The report was refreshed by the user (customize dialog) rather than by the program.</summary>
+    Protected RefreshMan As Boolean
+    ''' <summary>The title shown above merged (multi-company) reports; hidden for a single report.</summary>
+    Protected WithEvents lblMergeTitle As New Label
+
+    ''' <summary>The grid's right-click menu: Customize, Print Preview and Refresh.</summary>
+    Protected Function CreateContextMenu() As ContextMenu
+        Dim menu As New ContextMenu
+        menu.MenuItems.Add("&Customize...", Sub(s, e) ShowCustomizeDlg(eTabIndex.Default, 0, Nothing))
+        menu.MenuItems.Add("Print Pre&view", Sub(s, e) Preview())
+        menu.MenuItems.Add("&Refresh", Sub(s, e) RefreshReport(Me))
+        Return menu
+    End Function
+
+    ''' <summary>Opens the report's options dialog on the given tab.</summary>
+    Protected Sub ShowCustomizeDlg(ByVal eTab As eTabIndex, ByVal iUserTabIndex As Integer, ByRef selectControl As Object)
+        ShowCustomize_Base(eTab, iUserTabIndex, Options, selectControl)
+    End Sub
+
+    ''' <summary>Shows the report's options dialog and refreshes the report when it closes with OK.</summary>
+    Protected Sub ShowCustomizeDialog(ByVal frm As Form, ByVal dlg As Form)
+        If dlg.ShowDialog(frm) = DialogResult.OK Then
+            _isReportCustomized = True
+            CType(frm, IReportForm).RefreshReport(frm)
+        End If
+    End Sub
+
+    ''' <summary>Loads the report's data into its grid: the report is built again from its options.</summary>
+    Protected Overridable Sub SetDataTable()
+        UpdateReport()
+    End Sub
+
+    ''' <summary>Sets the window icon from the image library; no art ships, so the window keeps its own icon.</summary>
+    Protected Sub SetFormIcon(ByVal frm As Form, ByVal imageName As String)
+        frm.ShowIcon = True
+    End Sub
+
+    ''' <summary>Fits the report's grids to the window.</summary>
+    Protected Sub ResizeRepToFit()
+        ResizeCtrl()
+    End Sub
+
+    ''' <summary>Widens the report's undocked grids to the right edge of their container.</summary>
+    Protected Sub ResizeCtrl()
+        Dim grids As GridControl() = GetGrids()
+        If grids Is Nothing Then Return
+        For Each g As GridControl In grids
+            If g IsNot Nothing AndAlso g.Parent IsNot Nothing AndAlso g.Dock = DockStyle.None Then g.Width = Math.Max(0, g.Parent.ClientSize.Width - g.Left)
+        Next
+    End Sub
+
+    ''' <summary>Keeps the grids inside the window after a load or resize.</summary>
+    Protected Sub CheckSize()
+        ResizeCtrl()
+    End Sub
+
+    ''' <summary>Drops the customize changes (filters, sort, tab) once they are shown.</summary>
+    Protected Sub UndoReportCustomized(ByRef isCustomized As Boolean, ByVal changeItems As ArrayList, ByVal bReset As Boolean, ByVal frm As Form)
+        If bReset Then changeItems.Clear()
+        isCustomized = False
+    End Sub
+
+    ''' <summary>Applies the report's options to the window: its title.</summary>
+    Protected Sub SetFormCustomizations(ByVal frm As Form, ByVal reportOptions As Object)
+        If Not String.IsNullOrEmpty(ReportTitle) Then frm.Text = ReportTitle
+    End Sub
+
+    ''' <summary>Applies the options again when the report is left as it was.</summary>
+    Protected Sub ResetFormCustomizations(ByVal frm As Form, ByVal reportOptions As Object)
+        SetFormCustomizations(frm, reportOptions)
+    End Sub
+
+    ''' <summary>The report grids' common settings: one cell is selected at a time, Enter moves down.</summary>
+    Protected Sub ApplyGridSettings(ByVal grid As GridControl)
+        grid.Options.RangeSelection = False
+        grid.Options.EnterKeyDirection = GridDirectionType.Down
+    End Sub
+
+    ''' <summary>Lets the user sort the grid's rows by a column with a click on its header.</summary>
+    Protected Sub EnableGridSorting(ByVal grid As GridControl)
+        AddHandler grid.CellClick, Sub(s As Object, e As GridCellClickEventArgs)
+                                       If e.RowIndex = 0 AndAlso e.ColIndex > 0 Then SortGridByColumn(grid, e.ColIndex)
+                                   End Sub
+    End Sub
+
+    Private Shared Sub SortGridByColumn(ByVal grid As GridControl, ByVal colIndex As Integer)
+        Dim rows As New List(Of Object())
+        For r As Integer = 1 To grid.RowCount
+            Dim cells(grid.ColCount) As Object
+            For c As Integer = 0 To grid.ColCount
+                cells(c) = grid(r, c).CellValue
+            Next
+            rows.Add(cells)
+        Next
+        rows.Sort(Function(a, b) Comparer.Default.Compare(a(colIndex), b(colIndex)))
+        For r As Integer = 1 To rows.Count
+            For c As Integer = 0 To grid.ColCount
+                grid(r, c).CellValue = rows(r - 1)(c)
+            Next
+        Next
     End Sub
 
     ''' <summary>The report's settings as XML, saved with a customized report.</summary>

@@ -138,6 +138,19 @@ Public Class ReportOptionsBase
 		Return Clone()
 	End Function
 
+	''' <summary>The options were changed since the report was last built from them.</summary>
+	Public Property IsDirty As Boolean
+
+	''' <summary>The report's period as shown in its heading: "from to".</summary>
+	Public Overridable Function GetDateRange() As String
+		Return Format(StartDate, "dd-MMM-yyyy") & " to " & Format(EndDate, "dd-MMM-yyyy")
+	End Function
+
+	''' <summary>Takes the options the report was opened with as the ones to build it from.</summary>
+	Public Overridable Sub SetReportParameter()
+		IsDirty = True
+	End Sub
+
 	''' <summary>The columns of a multi-column report (one per period or company), and the report's place in a merge.</summary>
 	Public ReadOnly Property Columns As New List(Of ReportColumn)
 	Public Property SerialNumber As Integer

@@ -59,7 +59,7 @@ Public Class frmOrderDetails
 
     Private Sub Customize()
         Me.MenuItem = True
-        Me.Title = "Order Details"
+        Me.ReportTitle = "Order Details"
 
     End Sub
 

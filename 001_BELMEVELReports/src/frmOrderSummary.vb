@@ -166,7 +166,7 @@ Partial Public Class frmOrderSummary
 
     Private Sub Customize()
         Me.MenuItem = True
-        Me.Title = GetReportTitle()
+        Me.ReportTitle = GetReportTitle()
 
     End Sub
 #End Region
