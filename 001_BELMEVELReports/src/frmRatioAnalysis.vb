@@ -155,7 +155,7 @@ Public Class frmRatioAnalysis
 
         ' The column test uses the highlighted cell, but the drill-down call passes the current
         ' cell.
-        If DrilldownEnable And GetActiveGridControl(Me).Item.HighlightCell.ColIndex > 1 Then
+        If DrilldownEnable And GetActiveGridControl(Me).Item.CurrentCell.ColIndex > 1 Then
             If e.KeyValue = System.Windows.Forms.Keys.Enter OrElse e.KeyValue = System.Windows.Forms.Keys.Return Then
                 DrillDown(GetActiveGridControl(Me).Item.CurrentCell.RowIndex, GetActiveGridControl(Me).Item.CurrentCell.ColIndex)
             End If

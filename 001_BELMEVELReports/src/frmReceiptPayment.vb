@@ -82,6 +82,11 @@ Imports BELMEVEL
     Private Sub grdGT_LeftColChanged(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.Grid.GridRowColIndexChangedEventArgs)
     End Sub
 #End Region
+    ''' <summary>The number this window knows itself by.</summary>
+    Private Function Get_WindowID() As INT_WINDOW_ID
+        Return INT_WINDOW_ID.RECEIPT_PAYMENT
+    End Function
+
     Public Sub RefreshReport(ByVal sender As Object) Implements BELMEVEL.IReportForm.RefreshReport
 
     End Sub
@@ -168,5 +173,10 @@ End Class
     End Sub
 
     Public Property WindowID As Object
+
+    ''' <summary>Names the options after their window: the title the report is shown and printed with.</summary>
+    Private Sub SetName()
+        Title = "Receipt And Payment"
+    End Sub
 End Class
 #End Region

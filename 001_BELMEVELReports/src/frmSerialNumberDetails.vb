@@ -173,6 +173,13 @@ Public Class frmSerialNumberDetails
         Return Me.WindowKey
     End Function
 
+    ''' <summary>The report's rows, built by its data source from the report's options.</summary>
+    Private Function GetData() As Object
+        Dim source As New SerialNumberDetailData
+        source.Options = Me.Options
+        Return source.GetData()
+    End Function
+
     Private Sub FillData()
 
         data = CType(Me.GetData(), Collection.SerialNumberDetails.VoucherData)

@@ -166,6 +166,13 @@ Public Class frmSerialNumberHistory
         Return Me.WindowKey
     End Function
 
+    ''' <summary>The report's rows, built by its data source from the report's options.</summary>
+    Private Function GetData() As Object
+        Dim source As New SerialNumberHistoryData
+        source.Options = Me.Options
+        Return source.GetData()
+    End Function
+
     Private Sub FillData()
 
         data = CType(Me.GetData(), Collection.SerialNumberDetails.VoucherData)

@@ -103,6 +103,13 @@ Partial Public Class frmStockQueryReport
 		End If
 	End Sub
 
+	''' <summary>Offers the main grid's columns in the customize dialog, the hidden ones unchecked.</summary>
+	Private Sub AddCustomColumns(ByVal eTab As Global.BELMEVEL.eTabIndex, ByVal dlg As frmCustomizeSmartReports)
+		For c As Integer = 1 To Grd.ColCount
+			dlg.AddColumn(Convert.ToString(Grd(0, c).Text), Not Grd.Cols.IsHidden(c))
+		Next
+	End Sub
+
 	Private Sub frmStockQueryReport_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
 	End Sub
 

@@ -17,6 +17,8 @@ namespace Syncfusion.Windows.Forms.Grid
         public bool HasCurrentCell { get { return RowIndex > 0 || ColIndex > 0; } }
         public GridRangeInfo Range { get { return GridRangeInfo.Cell(RowIndex, ColIndex); } }
         public GridStyleInfo Info { get { return model[RowIndex, ColIndex]; } }
+        /// <summary>The text of the current cell.</summary>
+        public string Text { get { return Info.Text; } }
         public CollapsingStateStyleInfo CollapsingState { get; private set; }
         public bool IsEditing { get { return Grid != null && Grid.IsEditing; } }
         public GridCellRendererBase Renderer { get { return Grid == null ? null : Grid.TextRenderer; } }

@@ -21,6 +21,8 @@ namespace Syncfusion.Windows.Forms.Grid
             set { if (rows) model.RowCount = value; else model.ColCount = value; }
         }
         public int HeaderCount { get; set; }
+        /// <summary>The row (column) of the current cell.</summary>
+        public int Current { get { return rows ? model.CurrentCell.RowIndex : model.CurrentCell.ColIndex; } }
         public int FrozenCount { get; set; }
         public int FrozenCols { get { return FrozenCount; } set { FrozenCount = value; } }
         /// <summary>Rows (columns) kept hidden at the end; stored only.</summary>

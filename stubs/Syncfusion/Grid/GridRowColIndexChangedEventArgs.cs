@@ -8,6 +8,7 @@ namespace Syncfusion.Windows.Forms.Grid
 {
     public class GridRowColIndexChangedEventArgs : EventArgs
     {
+        public GridRowColIndexChangedEventArgs() { }
         public GridRowColIndexChangedEventArgs(int oldIndex, int newIndex) { OldIndex = oldIndex; NewIndex = newIndex; }
         public int OldIndex { get; private set; }
         public int NewIndex { get; private set; }

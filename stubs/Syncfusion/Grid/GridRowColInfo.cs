@@ -44,6 +44,16 @@ namespace Syncfusion.Windows.Forms.Grid
         /// <summary>The pick list offered in the column.</summary>
         public StringCollection LookUp { get; } = new StringCollection();
         public object Tag { get; set; }
+        /// <summary>The background of the row's (column's) cells; setting it paints each of them.</summary>
+        public System.Drawing.Color BackColor
+        {
+            get { return row ? model[Index, 1].BackColor : model[1, Index].BackColor; }
+            set
+            {
+                int n = row ? model.ColCount : model.RowCount;
+                for (int i = 0; i <= n; i++) (row ? model[Index, i] : model[i, Index]).BackColor = value;
+            }
+        }
         /// <summary>The cells of this row, by column.</summary>
         public GridRowCells Cells { get { return new GridRowCells(model, Index); } }
     }
