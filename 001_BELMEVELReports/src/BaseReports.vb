@@ -257,6 +257,24 @@ Public Class BaseReports
         frm.ShowIcon = True
     End Sub
 
+    ''' <summary>The window's frame in the main window (its grip box is what border and caption add).</summary>
+    Public ReadOnly Property DockPanel As ReportDockFrame
+        Get
+            Return New ReportDockFrame(Me)
+        End Get
+    End Property
+
+    ''' <summary>Sets up the report's grids when the window loads: the common grid settings, then fitted to the window.</summary>
+    Protected Sub CustomizeView()
+        Dim grids As GridControl() = GetGrids()
+        If grids IsNot Nothing Then
+            For Each g As GridControl In grids
+                If g IsNot Nothing Then ApplyGridSettings(g)
+            Next
+        End If
+        ResizeCtrl()
+    End Sub
+
     ''' <summary>Fits the report's grids to the window.</summary>
     Protected Sub ResizeRepToFit()
         ResizeCtrl()

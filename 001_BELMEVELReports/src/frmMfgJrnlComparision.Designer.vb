@@ -123,7 +123,7 @@ Partial Class frmMfgJrnlComparision
         Me.lblTitle.Appearance.Options.UseFont = True
         Me.lblTitle.Appearance.Options.UseTextOptions = True
         Me.lblTitle.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.lblTitle.AutoSizeMode = System.Windows.Forms.LabelAutoSizeMode.None
+        Me.lblTitle.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
         Me.lblTitle.Location = New System.Drawing.Point(8, 16)
         Me.lblTitle.Name = "lblTitle"
         Me.lblTitle.Size = New System.Drawing.Size(633, 17)

@@ -20,6 +20,7 @@ namespace DevExpress.XtraBars
         public string Text { get; set; }
         public int DockCol { get; set; }
         public int DockRow { get; set; }
+        public int Offset { get; set; }
         public BarDockStyle DockStyle { get; set; } = BarDockStyle.Top;
         public LinksInfo LinksPersistInfo { get; private set; }
         public BarOptions OptionsBar { get; } = new BarOptions();

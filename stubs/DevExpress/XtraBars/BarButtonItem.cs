@@ -8,6 +8,7 @@ namespace DevExpress.XtraBars
         public bool Down { get; set; }
         public string Description { get; set; }
         public int GroupIndex { get; set; }
+        public bool ActAsDropDown { get; set; }
         public bool BindableChecked { get { return Down; } set { Down = value; } }
     }
 }

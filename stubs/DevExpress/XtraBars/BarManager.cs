@@ -15,6 +15,9 @@ namespace DevExpress.XtraBars
         public bool AllowQuickCustomization { get; set; } = true;
         public bool AllowCustomization { get; set; } = true;
         public bool AllowMoveBarOnToolbar { get; set; } = true;
+        public bool AllowShowToolbarsPopup { get; set; } = true;
+        /// <summary>The pop-up items (sub menus, pop-up menus) the manager owns.</summary>
+        public List<BarPopupBase> PopupControls { get; } = new List<BarPopupBase>();
         public BarToolbarsLocation ToolbarLocation { get; set; }
         public object LargeImages { get; set; }
         private bool initializing;

@@ -5,5 +5,8 @@ namespace DevExpress.XtraBars
     public class BarPropertiesBar
     {
         public ExpandCollapseDirection ExpandingDirection { get; set; }
+        public bool AllowLinkLighting { get; set; } = true;
+        public System.Drawing.Size DefaultGlyphSize { get; set; }
+        public System.Drawing.Size DefaultLargeGlyphSize { get; set; }
     }
 }

@@ -4,7 +4,7 @@ using System.Windows.Forms;
 
 namespace DevExpress.XtraBars
 {
-    public class BarSubItem : BarItem
+    public class BarSubItem : BarItem, BarPopupBase
     {
         public System.Drawing.Size Size { get; set; }
         public BarSubItem() { LinksPersistInfo = new LinksInfo(null); }

@@ -47,6 +47,20 @@ namespace DevExpress.XtraPrinting
             PrintingSystem.SetContent(graph, picture);
         }
 
+        /// <summary>Builds the document and shows the print dialog, printing on OK.</summary>
+        public void PrintDlg()
+        {
+            CreateDocument();
+            using (PrintDialog dlg = new PrintDialog())
+            {
+                dlg.Document = PrintingSystem.Document;
+                if (dlg.ShowDialog() == DialogResult.OK) PrintingSystem.Document.Print();
+            }
+        }
+
+        /// <summary>Builds the document and shows it in the preview window.</summary>
+        public void PrintPreview() { CreateDocument(); ShowPreview(); }
+
         public void ShowPreview()
         {
             using (Form f = new Form())

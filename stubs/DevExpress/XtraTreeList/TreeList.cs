@@ -112,6 +112,7 @@ namespace DevExpress.XtraTreeList
                 var e = new CustomDrawNodeCellEventArgs(node, node.Text) { Column = new Columns.TreeListColumn(textField) };
                 CustomDrawNodeCell?.Invoke(this, e);
                 node.Text = e.CellText;
+                if (e.Appearance.Options.UseBackColor) node.BackColor = e.Appearance.BackColor;
                 var g = new GetStateImageEventArgs(node);
                 GetStateImage?.Invoke(this, g);
                 node.StateImageIndex = g.NodeImageIndex;

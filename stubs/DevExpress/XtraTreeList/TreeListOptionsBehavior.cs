@@ -10,5 +10,6 @@ namespace DevExpress.XtraTreeList
         public bool AllowQuickHideColumns { get; set; } = true;
         public bool PopulateServiceColumns { get; set; }
         public bool ResizeNodes { get; set; } = true;
+        public bool AllowAutoFilter { get; set; }
     }
 }
