@@ -58,6 +58,20 @@ Public Class BaseReports
     ''' <summary>Whether the report is shown again after it is printed.</summary>
     Public ShowReportOnPrint As Boolean
 
+    ''' <summary>The font the report's grids are drawn in: the window's own font.</summary>
+    Protected ReadOnly Property AppearanceFont() As Font
+        Get
+            Return Font
+        End Get
+    End Property
+
+    ''' <summary>Stretches the report's grids to the width of what holds them after the window is resized.</summary>
+    Protected Sub ResizeControls()
+        For Each grid As GridControl In GetMultiGridControl()
+            grid.Width = grid.Parent.ClientSize.Width - grid.Left
+        Next
+    End Sub
+
     ''' <summary>Sets the window's height, given in twips (15 to a pixel).</summary>
     Protected Sub SetHeight(ByVal twips As Integer)
         Height = twips \ 15
@@ -151,6 +165,58 @@ Public Class BaseReports
 
     Protected Overridable Sub DrillDown(ByVal rowIndex As Integer, ByVal colIndex As Integer)
     End Sub
+
+    ''' <summary>Opens the report the options are for (ParamX opens report X) over those options.</summary>
+    Protected Sub DrillDown(ByVal options As Object)
+        Call New ReportsFactory().ShowReport(options.GetType().Name.Substring(5), options)
+    End Sub
+
+    ''' <summary>Makes the window count as left (no longer active) when another window is activated.</summary>
+    Protected Sub SetHandler()
+        AddHandler Deactivate, AddressOf CallOnLeave
+    End Sub
+
+    ''' <summary>Puts the options' captions on the report's columns; a report with captions to map overrides it.</summary>
+    Protected Overridable Sub MapText()
+    End Sub
+
+    ''' <summary>The ID of the window (its entry in WID); a report's GetWindowID returns it.</summary>
+    Public Property WindowID() As String
+
+    ''' <summary>Shows title as the window's caption and keeps it as the report's title.</summary>
+    Protected Sub SetHeader(ByVal title As String)
+        ReportTitle = title
+        Text = title
+    End Sub
+
+    ''' <summary>Sets the report's controls up: its first grid becomes the one the user works in.</summary>
+    Protected Sub InitFormControls()
+        Dim grids As GridControl() = GetMultiGridControl()
+        If grids.Length > 0 Then ExGridInitialize(grids(0))
+    End Sub
+
+    ''' <summary>Lays the working grid out again for the options (from row on, starting at column startCol) and redraws it.</summary>
+    Protected Sub ChangeGrid(ByVal options As GridExtensions.IMyGridHelper, Optional ByRef row As Integer = 0, Optional ByVal startCol As Integer = 1)
+        If ActiveGrid IsNot Nothing Then ActiveGrid.Refresh()
+    End Sub
+
+    ''' <summary>Whether the box holds a date.</summary>
+    Protected Shared Function CheckDate(ByVal box As TextBox) As Boolean
+        Return IsDate(box.Text)
+    End Function
+
+    ''' <summary>Whether text holds something other than blanks.</summary>
+    Protected Shared Function CheckText(ByVal text As String) As Boolean
+        Return text.Trim() <> ""
+    End Function
+
+    ''' <summary>Runs a statement that changes the company database; returns the rows it touched.</summary>
+    Protected Shared Function ExecDMLCommand(ByVal sql As String) As Integer
+        Return New DBMisc().ExecSQLQuery(sql)
+    End Function
+
+    ''' <summary>The filters put on the report's columns (column, condition, values).</summary>
+    Protected ReadOnly FilteredColumns As New ColumnFilterCollection
 
     ''' <summary>The report's period as printed above it.</summary>
     Protected Function GetDateRangeString(ByVal grid As Object, ByVal rs As Object) As String
