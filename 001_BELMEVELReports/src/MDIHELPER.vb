@@ -18,6 +18,13 @@ Public NotInheritable Class MDIHELPER
         Return New MDIHELPER(If(Application.OpenForms.Count > 0, Application.OpenForms(0), Nothing))
     End Function
 
+    ''' <summary>The report window active in the main window (Nothing when none is open).</summary>
+    Public ReadOnly Property ActiveForm As Form
+        Get
+            Return If(mParent Is Nothing, Nothing, If(mParent.ActiveMdiChild, Form.ActiveForm))
+        End Get
+    End Property
+
     ''' <summary>The area the child windows are shown in (the MDI client area), or the screen's working area when there is no main window.</summary>
     Public ReadOnly Property DockPanel As Rectangle
         Get

@@ -5,6 +5,13 @@
 ''' </summary>
 Public Module ReportGlobals
 
+    ''' <summary>The program's main window, as the report windows reach it.</summary>
+    Public ReadOnly Property mdi_belmevel() As MDIHELPER
+        Get
+            Return MDIHELPER.GetMDIParent()
+        End Get
+    End Property
+
     ''' <summary>The ADO connection to the open company's database.</summary>
     Public ReadOnly Property gMainConn() As ADODB.Connection
         Get

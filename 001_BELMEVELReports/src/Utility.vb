@@ -13,6 +13,18 @@ Public NotInheritable Class Utility
         End Get
     End Property
 
+    ''' <summary>The first report column after the row header.</summary>
+    Public Const rCol As Integer = 1
+    ''' <summary>The heading of the reports' quantity columns.</summary>
+    Public Const QuantityHeader As String = "Quantity"
+    ''' <summary>Whether report rows are painted in alternating colours.</summary>
+    Public Shared Property RowBackColor() As Boolean = True
+
+    ''' <summary>A date (given as text) in the reports' date format, e.g. 1-Apr-2026.</summary>
+    Public Shared Function FormatDate(ByVal value As String) As String
+        Return Format(CDate(value), "d-MMM-yyyy")
+    End Function
+
     ''' <summary>Shows an information message with an OK button.</summary>
     Public Shared Sub ShowInfoMessageDialog(ByVal message As String, ByVal caption As String)
         MessageBox.Show(message, caption, MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -527,6 +527,13 @@ Public Class frmMfgJrnlComparision
     Private Function GetFolderPath() As String
         Return Application.StartupPath
     End Function
+
+    ''' <summary>Reads back an object saved with the binary formatter (the .ds data set, the .prm parameters).</summary>
+    Private Function Deserialize(ByVal fileName As String) As Object
+        Using st As New FileStream(fileName, FileMode.Open, FileAccess.Read)
+            Return New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter().Deserialize(st)
+        End Using
+    End Function
     Private Sub PrintableComponentLink1_CreateReportHeaderArea(ByVal sender As Object, ByVal e As DevExpress.XtraPrinting.CreateAreaEventArgs)
 
     End Sub

@@ -196,7 +196,7 @@ Imports DevExpress.XtraTreeList
             BELMEVELMsgBox(ex.GetMessage(Me), ex.GetCaption(Me))
         Catch ex As Exception
             ' Handle generic exceptions
-            HandleGenException(ex)
+            HandleException(ex)
         Finally
             ' unfreeze display
             Me.tv.EndUpdate()

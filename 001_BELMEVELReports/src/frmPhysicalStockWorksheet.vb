@@ -349,14 +349,14 @@ Public Class frmPhysicalStockWorksheet
     End Function
     Private Function GetGroupName() As String
         ' NULLVAL means no stock group is selected, and gives an empty name.
-        If DisplayOptions.StockGroupID <> NULLVAL Then
+        If DisplayOptions.StockGroupID <> Value_Unspecified Then
             Return APP.StockGroup.GetName(DisplayOptions.StockGroupID)
         End If
         Return ""
     End Function
     Private Function GetGodownName() As String
         ' NULLVAL means no godown is selected, and gives an empty name.
-        If DisplayOptions.GodownID <> NULLVAL Then
+        If DisplayOptions.GodownID <> Value_Unspecified Then
             Return APP.Godown.GetName(DisplayOptions.GodownID)
         End If
         Return ""

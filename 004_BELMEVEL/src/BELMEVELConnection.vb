@@ -17,6 +17,13 @@ Public Class BELMEVELConnection
         End Get
     End Property
 
+    ''' <summary>The ID of the user logged in to the open company.</summary>
+    Public Shared ReadOnly Property BELMEVELUserID() As Integer
+        Get
+            Return gUser.UserID
+        End Get
+    End Property
+
     ''' <summary>The rows of a query on the open company's database.</summary>
     Public Shared Function SQLExecuteDataTable(ByVal sql As String) As DataTable
         Return New DBMisc().GetDataTableSQL(sql)
