@@ -349,6 +349,11 @@ Public Class BaseReports
         ResizeCtrl()
     End Sub
 
+    ''' <summary>A quantity with the given decimal places followed by its unit symbol, e.g. "12.50 Kg".</summary>
+    Protected Shared Function GetFormattedValue(ByVal value As Decimal, ByVal decimalPlaces As Integer, ByVal symbol As String) As String
+        Return (value.ToString("N" & decimalPlaces) & " " & symbol).TrimEnd()
+    End Function
+
     ''' <summary>Fits the report's grids to the window.</summary>
     Protected Sub ResizeRepToFit()
         ResizeCtrl()

@@ -314,6 +314,12 @@ Public Class ParamStockSummary : Inherits ReportOptionsBase : Implements IParamS
         MyBase.New()
     End Sub
 
+    ''' <summary>The options saved in fileName; the defaults when no name is given or the file is not there.</summary>
+    Public Sub New(ByVal fileName As String)
+        MyBase.New()
+        If Not String.IsNullOrEmpty(fileName) AndAlso IO.File.Exists(fileName) Then ReportOptions.DeSerialize(Me, fileName)
+    End Sub
+
     Public Overrides Sub Reset()
     End Sub
 

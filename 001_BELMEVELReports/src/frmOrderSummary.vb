@@ -385,6 +385,11 @@ Partial Public Class frmOrderSummary
         Define.GetDefineInstance().SetLeft(Me.grd.Location.X)
     End Sub
 
+    ''' <summary>Sets the grids up before the report is drawn: the common grid settings, fitted to the window.</summary>
+    Private Sub InitialiseGrid()
+        CustomizeView()
+    End Sub
+
     Private Function GetGroupName() As String
 
     End Function

@@ -233,7 +233,7 @@ Partial Public Class frmPL
     Public Sub RefreshReport(ByVal sender As Object)
         ' Clear the Report & Fill it Again 
 
-        RefreshReport()
+        UpdateReport()
 
     End Sub
 

@@ -204,7 +204,7 @@ Public Class frmRatioAnalysis
     Public Sub RefreshReport(ByVal sender As Object)
         ' Clear the Report & Fill it Again 
 
-        RefreshReport()
+        UpdateReport()
 
     End Sub
 

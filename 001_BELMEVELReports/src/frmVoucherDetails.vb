@@ -175,6 +175,11 @@ Partial Public Class frmVoucherDetails
 
 #Region "IReportForm"
 
+    ''' <summary>The description (strDescription) of the master whose keyColumn is id in table.</summary>
+    Private Function GetMasterDescription(ByVal table As String, ByVal keyColumn As String, ByVal id As Integer) As Object
+        Return New DBMisc().ExecuteQueryReturnField("SELECT strDescription FROM [" & table & "] WHERE [" & keyColumn & "] = @p0", id)
+    End Function
+
     ''' <summary>
     ''' Description of LedgerID taken from tblLedger.
     ''' </summary>

@@ -49,7 +49,7 @@ namespace Syncfusion.Windows.Forms.Grid
         {
             SetStyle(ControlStyles.AllPaintingInWmPaint | ControlStyles.OptimizedDoubleBuffer | ControlStyles.ResizeRedraw | ControlStyles.UserPaint | ControlStyles.Selectable, true);
             BackColor = SystemColors.Window;
-            model = new GridModel();
+            model = new GridControlModel();
             model.CurrentCell.Grid = this;
             model.Changed += delegate { UpdateScrollBars(); Invalidate(); };
             editBox = new GridEditBox(this);
