@@ -24,6 +24,12 @@ Public NotInheritable Class App
         End Get
     End Property
 
+    ''' <summary>The open company's stock group names by ID.</summary>
+    Public Shared ReadOnly Property StockGroup() As New MasterNameLookup("StockGroup", "StockGroupID")
+
+    ''' <summary>The open company's godown names by ID.</summary>
+    Public Shared ReadOnly Property Godown() As New MasterNameLookup("tblGodown", "ID")
+
     ''' <summary>The name the user logged in with.</summary>
     Public Shared ReadOnly Property LoginID() As String
         Get
