@@ -108,6 +108,16 @@ Public Class BaseReports
         Return style
     End Function
 
+    ''' <summary>The number in a cell of the report's main grid.</summary>
+    Protected Property Float(ByVal rowIndex As Integer, ByVal colIndex As Integer) As Double
+        Get
+            Return Val(gcBase(rowIndex, colIndex).CellValue)
+        End Get
+        Set(ByVal value As Double)
+            gcBase(rowIndex, colIndex).CellValue = value
+        End Set
+    End Property
+
     ''' <summary>Shows again every row of the main grid that a collapsed (plus) row had hidden.</summary>
     Protected Sub ExpandAll()
         If gcBase Is Nothing Then Return
@@ -212,11 +222,31 @@ Public Class BaseReports
 
     ''' <summary>Runs a statement that changes the company database; returns the rows it touched.</summary>
     Protected Shared Function ExecDMLCommand(ByVal sql As String) As Integer
-        Return New DBMisc().ExecSQLQuery(sql)
+        Return SQLHelper.ExecuteNonQuery(sql)
     End Function
 
     ''' <summary>The filters put on the report's columns (column, condition, values).</summary>
     Protected ReadOnly FilteredColumns As New ColumnFilterCollection
+
+    ''' <summary>Whether the keys that jump to the grid's last (first) row may move there; set by the designers, stored.</summary>
+    Protected IsMoveLastRowAllowed As Boolean = True
+    Protected IsMoveFirstRowAllowed As Boolean = True
+
+    ''' <summary>The grid the user works in.</summary>
+    Protected Function GetCurrentGrid() As GridControl
+        Return ActiveGrid
+    End Function
+
+    ''' <summary>Shows another report window beside this one (in the same main window).</summary>
+    Protected Sub ShowForm(ByVal frm As Form)
+        frm.MdiParent = MdiParent
+        frm.Show()
+    End Sub
+
+    ''' <summary>Fits the report's grids to the window again.</summary>
+    Protected Sub ResizeReport()
+        ResizeControls()
+    End Sub
 
     ''' <summary>The report's period as printed above it.</summary>
     Protected Function GetDateRangeString(ByVal grid As Object, ByVal rs As Object) As String

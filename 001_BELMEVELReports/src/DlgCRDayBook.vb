@@ -121,11 +121,11 @@ Imports BELMEVEL.UI.Controls
 
     Public Sub UpdateReportParameters() Implements IReportCustomizeDialog.UpdateReportParameters
 
-        Dim rpt As DayBook
+        Dim rpt As frmDayBook
         Dim objDisplayOptions As ParamDayBook
 
         ' m_rptAssociatedReport must hold a DayBook, or the cast throws.
-        rpt = CType(m_rptAssociatedReport, DayBook)
+        rpt = CType(m_rptAssociatedReport, frmDayBook)
         objDisplayOptions = CType(GetObjectToSerialize(), ParamDayBook)
         rpt.DisplayOptions = objDisplayOptions
 
@@ -134,6 +134,15 @@ Imports BELMEVEL.UI.Controls
 #End Region
 
 #Region " Fill Controls "
+
+    ''' <summary>Fills the dialog's lists: ledgers, groups, sorting and cost centres.</summary>
+    Private Sub FillCombos()
+        FillLedgerCombo()
+        FillGroupCombo()
+        FillSortingCombo()
+        FillCostCenterNew()
+        FillComboVoucherEntries()
+    End Sub
 
     Private Sub FillLedgerCombo()
 
@@ -231,7 +240,7 @@ Imports BELMEVEL.UI.Controls
                     ' using field 1 and field 2.
                     If (ColStore(iLoopVar) = CONST_Cost_Center) Then
 
-                        Dim ColHolder As Array
+                        Dim ColHolder() As Object
 
                         ReDim ColHolder(CONST_DATARECORDCATEGORYBOUND - 1)
 

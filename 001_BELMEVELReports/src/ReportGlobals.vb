@@ -19,6 +19,38 @@ Public Module ReportGlobals
         End Get
     End Property
 
+    ''' <summary>The ADO connection string of the open company's database.</summary>
+    Public ReadOnly Property mstrConnectionString() As String
+        Get
+            Return gCon.GetConnectionString
+        End Get
+    End Property
+
+    ''' <summary>What the reports' SQL wraps a quoted date in; the server reads the quoted date
+    ''' as it is.</summary>
+    Public Const mstrDateFunction As String = ""
+
+    ''' <summary>A database value as a date, a whole number or an amount; Null gives the type's empty value.</summary>
+    Public Function GetDBDate(ByVal value As Object) As Date
+        If value Is Nothing OrElse IsDBNull(value) Then Return Nothing
+        Return CDate(value)
+    End Function
+
+    Public Function GetDBInt(ByVal value As Object) As Integer
+        If value Is Nothing OrElse IsDBNull(value) Then Return 0
+        Return CInt(value)
+    End Function
+
+    Public Function GetDBCur(ByVal value As Object) As Decimal
+        If value Is Nothing OrElse IsDBNull(value) Then Return 0D
+        Return CDec(value)
+    End Function
+
+    ''' <summary>The last day of the month the date falls in.</summary>
+    Public Function LastDayOfMonth(ByVal d As Date) As Date
+        Return New Date(d.Year, d.Month, Date.DaysInMonth(d.Year, d.Month))
+    End Function
+
     ''' <summary>True when the report options changed and the grid must be rebuilt.</summary>
     Public Change As Boolean
 
@@ -47,6 +79,18 @@ Public Module ReportGlobals
         cn.Open()
         Return New SqlClient.SqlCommand(sql, cn).ExecuteReader(CommandBehavior.CloseConnection)
     End Function
+
+    ''' <summary>Gives every other row of the grid the light row colour.</summary>
+    Public Sub updateBackColor(ByVal grid As GridExtensions.BaseGrid)
+        grid.BackColorAlternate = ColorGhostWhite
+    End Sub
+
+    ''' <summary>Makes the period the reports cover (App.DTFrom, App.DTTo) the report's own from and
+    ''' to dates; dates left empty keep the period as it is.</summary>
+    Public Sub ExpandDTFromPeriod(ByVal periodID As Object, ByVal fromDate As Object, ByVal toDate As Object)
+        If IsDate(fromDate) Then App.DTFrom = CDate(fromDate)
+        If IsDate(toDate) Then App.DTTo = CDate(toDate)
+    End Sub
 
     ''' <summary>The string resource numbered id ("STR" &amp; id in the project's resources);
     ''' Nothing when there is none.</summary>
@@ -80,5 +124,13 @@ Public Module ReportGlobals
 
     ''' <summary>The recordset the reports read a ledger's name through.</summary>
     Public gRsetLedger As New ADODB.Recordset
+
+    ''' <summary>The height of a report grid's rows, in pixels.</summary>
+    Public Const ROW_HEIGHT As Integer = 18
+
+    ''' <summary>Shows the wait (or the default) cursor over the window.</summary>
+    Public Sub SetCursor(ByVal cursor As enumCursor, ByVal frm As Form)
+        frm.Cursor = If(cursor = enumCursor.wait, Cursors.WaitCursor, Cursors.Default)
+    End Sub
 
 End Module

@@ -53,6 +53,9 @@ namespace Syncfusion.Windows.Forms.Grid
         public string Format { get; set; }
         public object Tag { get; set; }
         public bool Enabled { get; set; } = true;
+        /// <summary>Whether the cell's column (row) stays in view when the grid scrolls; stored.</summary>
+        public bool FrozenCol { get; set; }
+        public bool FrozenRow { get; set; }
         public bool ReadOnly { get; set; }
         public bool IsEmpty { get; set; } = true;
         public GridValueType TextType { get; set; }
@@ -69,6 +72,8 @@ namespace Syncfusion.Windows.Forms.Grid
         public GridHorizontalAlignment HorizontalAlignment { get { return horizontalAlignment; } set { horizontalAlignment = value; Changed(); } }
         /// <summary>The horizontal alignment under its other name.</summary>
         public GridTextAlign TextAlign { get { return (GridTextAlign)HorizontalAlignment; } set { HorizontalAlignment = (GridHorizontalAlignment)value; } }
+        /// <summary>The horizontal placement of the text (TextAlign).</summary>
+        public GridTextAlign Alignment { get { return TextAlign; } set { TextAlign = value; } }
         public GridVerticalAlignment VerticalAlignment { get { return verticalAlignment; } set { verticalAlignment = value; Changed(); } }
 
         public GridFontInfo Font { get { return font ?? (font = new GridFontInfo(this)); } }
