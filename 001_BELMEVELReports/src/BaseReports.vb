@@ -29,6 +29,14 @@ Public Class BaseReports
     Public Property PickBom() As Boolean
     ''' <summary>The id of the control (row) the report was drilled into from, handed to the detail window.</summary>
     Public Property ControlID() As Integer
+    ''' <summary>The report window itself, as its options dialog reads the report's settings (Report.SysTo).</summary>
+    Protected ReadOnly Property Report() As BaseReports
+        Get
+            Return Me
+        End Get
+    End Property
+    ''' <summary>The date the report runs to, handed to its options before they are customized (guess from the name).</summary>
+    Public Property SysTo() As Date
     ''' <summary>The grid the user works in; the first grid of the report when none was set.</summary>
     Public Property ActiveGrid() As GridControl
         Get

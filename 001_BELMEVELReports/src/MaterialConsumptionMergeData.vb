@@ -12,6 +12,8 @@ Imports Microsoft.VisualBasic
     Protected arrTotal As ArrayList
     Private mDisplayOptions As ParamMaterialConsumptionSummary
     Protected s As Hashtable
+    ''' <summary>The next grid row to write; the screen passes it ByRef to its fill, which leaves it past the last row written.</summary>
+    Public iRowIndex As Integer
 #End Region
 
 #Region "Public Constructor "
@@ -62,6 +64,13 @@ Imports Microsoft.VisualBasic
     ''' </summary>
     Public Function DoWork() As Collection.MaterialConsumptionSummary.Data
         Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' The merged report data the screen fills its grid from (what DoWork builds).
+    ''' </summary>
+    Public Function CreateData() As Collection.MaterialConsumptionSummary.Data
+        Return DoWork()
     End Function
 
     Protected Sub Merge(ByVal data As Collection.MaterialConsumptionSummary.Data)

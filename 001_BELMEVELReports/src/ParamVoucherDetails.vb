@@ -53,5 +53,14 @@ Public Class ParamVoucherDetails
         MyBase.Reset()
     End Sub
 
+    ''' <summary>
+    ''' The vouchers of LedgerID with their depreciation: LedgerID, VoucherDate, Amount, TotalDays,
+    ''' Rate and Depreciation, as the voucher-details screen reads them. Guess: the table name
+    ''' (tblDepreciationVoucher) is taken from what the columns describe.
+    ''' </summary>
+    Public Function GetData() As DataTable
+        Return New DBMisc().GetDataTableSQL("SELECT LedgerID, VoucherDate, Amount, TotalDays, Rate, Depreciation FROM tblDepreciationVoucher WHERE LedgerID = @p0 AND Type = @p1", mLedgerID, mType)
+    End Function
+
 
 End Class

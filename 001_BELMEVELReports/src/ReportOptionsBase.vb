@@ -26,6 +26,9 @@ Public Class ReportOptionsBase
 	Public Sub New()
 	End Sub
 
+	''' <summary>The date the report runs to, taken from the report window before the options are customized (guess from the name).</summary>
+	Public Property SysTo() As Date
+
 	Public Property CurrencySymbol() As String
 		Get
 			Return mCurrencySymbol

@@ -102,6 +102,18 @@ namespace BELMEVEL.Reports.Collection
 				set {mDecimalPlaces = value;}
 			}
 			#endregion Implementation of IRow
+			/// <summary>What the row's drill-down opens (the first non-zero of details, ledger, stock
+			/// item), with the voucher behind it and the currency and company the row was read in.</summary>
+			public int StockItemID { get; set; }
+			public int LedgerID { get; set; }
+			public int DetailsID { get; set; }
+			public int VoucherID { get; set; }
+			public int VoucherType { get; set; }
+			public int CatalogCurrencyId { get; set; }
+			public int CatalogCompanyId { get; set; }
+			/// <summary>The unit of the row's stock item: its Symbol and DecimalPlaces, kept on the row itself.</summary>
+			public Row StockItemUnits { get { return this; } }
+
 			/// <summary>
 			/// Constructor
 			/// </summary>

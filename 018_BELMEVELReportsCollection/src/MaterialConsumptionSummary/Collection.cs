@@ -40,6 +40,10 @@ namespace BELMEVEL.Reports.Collection.MaterialConsumptionSummary {
         public ColGroupCollection Cols;
         public ColGroup Col;
         public string Particulars;
+        /// <summary>Whether the row heads a group of child rows (the screen's walk stops at the first row that does not).</summary>
+        public bool Expandable;
+        /// <summary>The row's named values as the screen reads them: "Name" (the caption) and "Sign" ("S" for a row shown without indent).</summary>
+        public System.Collections.Hashtable Attributes = new System.Collections.Hashtable();
 
         #endregion Public Variables
 
@@ -104,6 +108,9 @@ namespace BELMEVEL.Reports.Collection.MaterialConsumptionSummary {
         public Row() {
         }
 
+        /// <summary>The number of child rows.</summary>
+        public int Count { get { return Rows == null ? 0 : Rows.Count; } }
+
         public override string ToString() {
             return DebugVisualizer.ToString(this);
         }
@@ -114,6 +121,18 @@ namespace BELMEVEL.Reports.Collection.MaterialConsumptionSummary {
     /// </summary>
     [Serializable]
     public class RowCollection : MyCollection<Row> {
+        /// <summary>The rows at every level: these and all their children.</summary>
+        public int TotalCount
+        {
+            get
+            {
+                int n = Count;
+                foreach (Row row in this)
+                    if (row != null && row.Rows != null) n += row.Rows.TotalCount;
+                return n;
+            }
+        }
+
         public override string ToString() {
             StringBuilder s = new StringBuilder();
             s.Append("RowCollection { ");
@@ -137,9 +156,16 @@ namespace BELMEVEL.Reports.Collection.MaterialConsumptionSummary {
         public decimal Consumption;
         public decimal OtherTransfers;
         public decimal ClosingValue;
+        /// <summary>The amount of this column (the screen writes it into the column's cell).</summary>
+        public decimal Amount;
+        /// <summary>The per-column figures under this group, one per merged column (guess: the screen walks them by index).</summary>
+        public ColGroupCollection Cols = new ColGroupCollection();
 
         public ColGroup() {
         }
+
+        public int Count { get { return Cols.Count; } }
+        public ColGroup this[int index] { get { return Cols[index]; } }
 
         public override string ToString() {
             return DebugVisualizer.ToString(this);

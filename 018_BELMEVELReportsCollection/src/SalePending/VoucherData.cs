@@ -40,6 +40,12 @@ namespace BELMEVEL.Reports.Collection.SalePending
         #region Public Properties
 
         /// <summary>
+        /// The vouchers the report lists, in the order they are shown (guess: the screen fills its
+        /// grid from this one collection).
+        /// </summary>
+        public VoucherRowCollection VoucherRows { get; set; } = new VoucherRowCollection();
+
+        /// <summary>
         /// Gets the Collection of Vouchers which have not 100% fulfilled their inventory part.
         /// </summary>
         public IVoucherRowCollection BillsNotMade {

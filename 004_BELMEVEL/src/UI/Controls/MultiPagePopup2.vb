@@ -8,6 +8,9 @@ Namespace UI.Controls
 
         Public Event PopupCancelClick As EventHandler
 
+        ''' <summary>The popup's skin as the designers set it (looks only).</summary>
+        Public ReadOnly Property LookAndFeel As New PopupLookAndFeel
+
         Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
             If keyData = Keys.Escape Then
                 HidePopup()
