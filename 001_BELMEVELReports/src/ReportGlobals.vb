@@ -133,4 +133,25 @@ Public Module ReportGlobals
         frm.Cursor = If(cursor = enumCursor.wait, Cursors.WaitCursor, Cursors.Default)
     End Sub
 
+    ''' <summary>A run of count spaces, put between parts of a title.</summary>
+    Public Function EmptySpace(ByVal count As Integer) As String
+        Return Space(count)
+    End Function
+
+    ''' <summary>The ADO connection the reports' own queries run on: the open company's.</summary>
+    Public Function GetAdoConnection() As ADODB.Connection
+        Return gMainConn
+    End Function
+
+    ''' <summary>The text with every tag replaced by value (the temporary-table prefix in a query).</summary>
+    Public Function ReplaceTag(ByVal text As String, ByVal tag As String, ByVal value As String) As String
+        Return text.Replace(tag, value)
+    End Function
+
+    ''' <summary>The prefix of the report tables made for this session (Voucher, Cancelledvch, VchType).
+    ''' Guess: "tmp".</summary>
+    Public Function GetTempPrefix() As String
+        Return "tmp"
+    End Function
+
 End Module

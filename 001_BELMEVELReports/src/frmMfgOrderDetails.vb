@@ -251,7 +251,7 @@ Partial Public Class frmMfgOrderDetails
             NetClosingDate = row.Item(1)
 
             Dim Rs1 As DataTable
-            Dim query As String
+            Dim sQuery As String
 
             '' Get the opening stock for normal items
             Rs1 = GetDataTable(String.Format(QUERY.SQL.FRMMFGORDERDETAILS_QUERY_3, OrderNumber, SqlString(displayOptions.StartDate), SqlString(displayOptions.EndDate)))
@@ -365,15 +365,25 @@ Partial Public Class frmMfgOrderDetails
     Private Sub PopulateTreeListForOrderStatus()
     End Sub
 
+    ''' <summary>The rows of a query on the open company's database.</summary>
+    Private Shared Function GetDataTable(ByVal sql As String) As DataTable
+        Return New DBMisc().GetDataTableSQL(sql)
+    End Function
+
+    ''' <summary>A date as a quoted SQL date literal ('yyyy-MM-dd'), for the report's query patterns.</summary>
+    Private Shared Function SqlString(ByVal value As Date) As String
+        Return "'" & value.ToString("yyyy-MM-dd", Globalization.CultureInfo.InvariantCulture) & "'"
+    End Function
+
     ''' <summary>
     ''' Returns the closing-stock rate for one item, godown and batch, valued up to endDate. The
     ''' Decimal result is widened to Double by the caller.
     ''' </summary>
     Private Function GetClosingStockRate(ByVal id As Integer, ByVal godownID As Integer, ByVal BatchName As String, ByVal startDate As Date, ByVal endDate As Date, Optional ByVal method As eValuationMethod = eValuationMethod.Default) As Decimal
-        Dim valuation As StockValuation
+        Dim valuation As StockValuation.StockValuation
         Dim rate As Decimal = 0
 
-        valuation = New StockValuation(Method:=StockValuation.eValuationUpto.EndDate, endDate:=endDate)
+        valuation = New StockValuation.StockValuation(Method:=StockValuation.eValuationUpto.EndDate, endDate:=endDate)
 
         rate = valuation.GetStockData(GodownID:=godownID, StockItemID:=id, BatchName:=BatchName).mvarClosingStock.Rate
 
@@ -480,7 +490,7 @@ Partial Public Class frmMfgOrderDetails
     ''' MdiParent is set before Customize so the form opens inside the main window.
     ''' </summary>
     Private Sub frmMfgProcess_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        MyBase.MdiParent = Global.BELMEVEL.MDIMain
+        MyBase.MdiParent = App.MainForm
         Customize()
     End Sub
 #End Region

@@ -6,7 +6,7 @@ namespace BELMEVEL.Reports.Collection.MonthlyVoucherRegister
     /// Groups the fund flow rows under one voucher name for the monthly register.
     /// </summary>
     [Serializable]
-    public class MainRow : IMainRow
+    public class MainRow : SubRow, IMainRow
     {
 
         #region Private Members

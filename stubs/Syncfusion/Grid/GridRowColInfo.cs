@@ -20,6 +20,12 @@ namespace Syncfusion.Windows.Forms.Grid
         }
         public bool VisibleInGridControl { get { return !Hidden; } set { Hidden = !value; } }
         public bool AllowCollapsing { get; set; }
+        /// <summary>The row's (column's) outline level, as Rows.GroupLevel[i] holds it.</summary>
+        public int GroupLevel
+        {
+            get { return (row ? model.Rows : model.Cols).GroupLevel[Index]; }
+            set { (row ? model.Rows : model.Cols).GroupLevel[Index] = value; }
+        }
 
         /// <summary>The header cell's text (row 0 of a column, column 0 of a row).</summary>
         public string Caption
