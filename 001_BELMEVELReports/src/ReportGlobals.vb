@@ -154,4 +154,11 @@ Public Module ReportGlobals
         Return "tmp"
     End Function
 
+    ''' <summary>Reads into obj the object saved (binary serialized) in fileName, e.g. a report's options.</summary>
+    Public Sub DeserializeObject(Of T)(ByRef obj As T, ByVal fileName As String)
+        Using stream As New IO.FileStream(fileName, IO.FileMode.Open, IO.FileAccess.Read)
+            obj = CType(New Runtime.Serialization.Formatters.Binary.BinaryFormatter().Deserialize(stream), T)
+        End Using
+    End Sub
+
 End Module

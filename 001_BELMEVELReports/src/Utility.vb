@@ -29,4 +29,14 @@ Public NotInheritable Class Utility
     Public Shared Sub ShowInfoMessageDialog(ByVal message As String, ByVal caption As String)
         MessageBox.Show(message, caption, MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
+    ''' <summary>Conversions of report values to the texts the reports show.</summary>
+    Public NotInheritable Class Convert
+        Private Sub New()
+        End Sub
+
+        ''' <summary>The period from fromDate to toDate, e.g. "1-Apr-2026 to 31-Mar-2027".</summary>
+        Public Shared Function DateRange(ByVal fromDate As Object, ByVal toDate As Object) As String
+            Return Format(CDate(fromDate), "d-MMM-yyyy") & " to " & Format(CDate(toDate), "d-MMM-yyyy")
+        End Function
+    End Class
 End Class

@@ -15,8 +15,8 @@ Partial Public Class frmStockVouchers
 
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.Panel1 = New System.Windows.Forms.Panel
-        Me.Grd = New GridExtensions.MyGridControl
-        Me.GrdGt = New GridExtensions.MyGridControl
+        Me.Grd = New MasterDetailsGrid
+        Me.GrdGt = New MasterDetailsGrid
         CType(Me.Grd, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GrdGt, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -66,8 +66,8 @@ Partial Public Class frmStockVouchers
         Me.ResumeLayout(False)
 
     End Sub
-    Public WithEvents Grd As GridExtensions.MyGridControl
-    Public WithEvents GrdGt As GridExtensions.MyGridControl
+    Public WithEvents Grd As MasterDetailsGrid
+    Public WithEvents GrdGt As MasterDetailsGrid
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
 #End Region
 

@@ -167,8 +167,8 @@ Partial Public Class frmStockVouchers : Inherits BaseReports : Implements IRepor
         Dim grdGtWidth As Integer
         Grd.BeginInit()
 
-        Me.Grd.Model.GridVisualStyles = GridVisualStyles.Office2007Black
-        Me.GrdGt.Model.GridVisualStyles = GridVisualStyles.Office2007Black
+        Me.Grd.Model.GridVisualStyles = Syncfusion.Windows.Forms.GridVisualStyles.Office2007Black
+        Me.GrdGt.Model.GridVisualStyles = Syncfusion.Windows.Forms.GridVisualStyles.Office2007Black
 
 
         ' ClosingVal is the highest ECOL value, so it doubles as the column count for both grids.
@@ -560,6 +560,13 @@ Partial Public Class frmStockVouchers : Inherits BaseReports : Implements IRepor
         Me.Cursor = Cursors.Default
         MyBase.Cursor = Cursors.Default
         Me.SetSortKey()
+    End Sub
+
+    ''' <summary>The rows come in date order (each grid row stays tied to its child for DrillDown),
+    ''' so the date column is recorded as the grid's sort key; the rows are not reordered.</summary>
+    Private Sub SetSortKey()
+        Grd.SortedCols.Clear()
+        Grd.SortedCols.Add(ECOL.mDate)
     End Sub
 
     Public Function GetWindowID() As String Implements IWindowID.GetWindowID

@@ -168,6 +168,35 @@ namespace BELMEVEL.Reports.Collection.StockVouchers
 			set { mTotalConsumption = value; }
 		}
 
+		/// <summary>The rows under the stock item, in date order, one grid row each.</summary>
+		public MyCollection<VoucherRow> Children { get; } = new MyCollection<VoucherRow>();
+		/// <summary>Whether there is an entry before the period; without one, PrevEntryValue is shown on the first row.</summary>
+		public bool IsPrevEntryExists { get; set; }
+		/// <summary>What the first row shows when there is no earlier entry.</summary>
+		public string PrevEntryValue { get; set; } = "Nil";
+		/// <summary>The totals of the rows, inward, outward and closing.</summary>
+		public StockTotals qty { get; } = new StockTotals();
+		/// <summary>The stock item's unit and decimal places.</summary>
+		public StockUnit Stock { get; } = new StockUnit();
+
+		/// <summary>
+		/// Works out each row's closing balance, running down the rows from the first: closing
+		/// quantity and value are the previous row's plus inward less outward, the closing rate their
+		/// quotient (0 at zero quantity).
+		/// </summary>
+		public void Fill()
+		{
+			decimal q = 0, v = 0;
+			foreach (VoucherRow row in Children)
+			{
+				q += row.Qty.In - row.Qty.Out;
+				v += row.Value.In - row.Value.Out;
+				row.Qty.Closing = q;
+				row.Value.Closing = v;
+				row.Rate.Closing = q != 0 ? Math.Abs(v / q) : 0;
+			}
+		}
+
 		public MainRow()
 		{
 		}

@@ -37,6 +37,9 @@ namespace Syncfusion.Windows.Forms.Grid
         public GridRangeInfoHelper RangeInfoHelper { get; private set; }
         public GridCurrentCell CurrentCell { get; private set; }
         public GridModelDimensions Dimensions { get; private set; }
+        /// <summary>The grid's look and whether columns size themselves to their contents; stored.</summary>
+        public Syncfusion.Windows.Forms.GridVisualStyles GridVisualStyles { get; set; }
+        public bool AutoSizeColumns { get; set; }
         public int DefaultColWidth { get; set; } = 64;
         public int DefaultRowHeight { get; set; } = 19;
 

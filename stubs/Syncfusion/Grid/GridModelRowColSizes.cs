@@ -34,6 +34,8 @@ namespace Syncfusion.Windows.Forms.Grid
         }
 
         public void SetSize(int index, int size) { this[index] = size; }
+        /// <summary>Gives rows (columns) from..to back their default size.</summary>
+        public void ResetBySpan(int from, int to) { for (int i = from; i <= to; i++) sizes.Remove(i); model.OnChanged(); }
         public void SetRange(int from, int to, int size) { for (int i = from; i <= to; i++) sizes[i] = size; model.OnChanged(); }
 
         internal void Shift(int from, int delta)

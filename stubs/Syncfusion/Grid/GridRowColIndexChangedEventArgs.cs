@@ -10,6 +10,8 @@ namespace Syncfusion.Windows.Forms.Grid
     {
         public GridRowColIndexChangedEventArgs() { }
         public GridRowColIndexChangedEventArgs(int oldIndex, int newIndex) { OldIndex = oldIndex; NewIndex = newIndex; }
+        /// <summary>From the cell (oldRow, oldCol) to (newRow, newCol); the indexes are the columns.</summary>
+        public GridRowColIndexChangedEventArgs(int oldRow, int oldCol, int newRow, int newCol) { OldIndex = oldCol; NewIndex = newCol; }
         public int OldIndex { get; private set; }
         public int NewIndex { get; private set; }
     }
