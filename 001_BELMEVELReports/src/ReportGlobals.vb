@@ -5,6 +5,13 @@
 ''' </summary>
 Public Module ReportGlobals
 
+    ''' <summary>The program's main window, as the report windows reach it.</summary>
+    Public ReadOnly Property mdi_belmevel() As MDIHELPER
+        Get
+            Return MDIHELPER.GetMDIParent()
+        End Get
+    End Property
+
     ''' <summary>The ADO connection to the open company's database.</summary>
     Public ReadOnly Property gMainConn() As ADODB.Connection
         Get
@@ -145,6 +152,34 @@ Public Module ReportGlobals
     ''' <summary>Shows the wait (or the default) cursor over the window.</summary>
     Public Sub SetCursor(ByVal cursor As enumCursor, ByVal frm As Form)
         frm.Cursor = If(cursor = enumCursor.wait, Cursors.WaitCursor, Cursors.Default)
+    End Sub
+
+    ''' <summary>A run of count spaces, put between parts of a title.</summary>
+    Public Function EmptySpace(ByVal count As Integer) As String
+        Return Space(count)
+    End Function
+
+    ''' <summary>The ADO connection the reports' own queries run on: the open company's.</summary>
+    Public Function GetAdoConnection() As ADODB.Connection
+        Return gMainConn
+    End Function
+
+    ''' <summary>The text with every tag replaced by value (the temporary-table prefix in a query).</summary>
+    Public Function ReplaceTag(ByVal text As String, ByVal tag As String, ByVal value As String) As String
+        Return text.Replace(tag, value)
+    End Function
+
+    ''' <summary>The prefix of the report tables made for this session (Voucher, Cancelledvch, VchType).
+    ''' Guess: "tmp".</summary>
+    Public Function GetTempPrefix() As String
+        Return "tmp"
+    End Function
+
+    ''' <summary>Reads into obj the object saved (binary serialized) in fileName, e.g. a report's options.</summary>
+    Public Sub DeserializeObject(Of T)(ByRef obj As T, ByVal fileName As String)
+        Using stream As New IO.FileStream(fileName, IO.FileMode.Open, IO.FileAccess.Read)
+            obj = CType(New Runtime.Serialization.Formatters.Binary.BinaryFormatter().Deserialize(stream), T)
+        End Using
     End Sub
 
 End Module

@@ -166,7 +166,7 @@ Partial Public Class frmOrderSummary
 
     Private Sub Customize()
         Me.MenuItem = True
-        Me.Title = GetReportTitle()
+        Me.ReportTitle = GetReportTitle()
 
     End Sub
 #End Region
@@ -383,6 +383,11 @@ Partial Public Class frmOrderSummary
     ''' </summary>
     Private Sub grdGT_LeftColChanged(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.Grid.GridRowColIndexChangedEventArgs)
         Define.GetDefineInstance().SetLeft(Me.grd.Location.X)
+    End Sub
+
+    ''' <summary>Sets the grids up before the report is drawn: the common grid settings, fitted to the window.</summary>
+    Private Sub InitialiseGrid()
+        CustomizeView()
     End Sub
 
     Private Function GetGroupName() As String

@@ -19,6 +19,12 @@ Public Class BELMEVELConnection
 
     ''' <summary>Whether serial numbers are kept per stock item (the serial number reports then list an item's numbers).</summary>
     Public Shared Property BperStockItem As Boolean = True
+    ''' <summary>The ID of the user logged in to the open company.</summary>
+    Public Shared ReadOnly Property BELMEVELUserID() As Integer
+        Get
+            Return gUser.UserID
+        End Get
+    End Property
 
     ''' <summary>The rows of a query on the open company's database.</summary>
     Public Shared Function SQLExecuteDataTable(ByVal sql As String) As DataTable

@@ -11,6 +11,13 @@ namespace GridExtensions
         {
             return new GridAppearanceSettings { BorderAppearance = value };
         }
+        private readonly Syncfusion.Windows.Forms.Grid.GridControlBase grid;
+
+        public GridAppearanceSettings() { }
+        public GridAppearanceSettings(Syncfusion.Windows.Forms.Grid.GridControlBase grid) { this.grid = grid; }
+
+        /// <summary>The looks of the grid's cells in range.</summary>
+        public GridRangeStyle this[Syncfusion.Windows.Forms.Grid.GridRangeInfo range] { get { return new GridRangeStyle(grid, range); } }
 
         public bool AllowPrintRowRange { get; set; }
         public bool AutoScroll { get; set; }

@@ -19,6 +19,8 @@ namespace Syncfusion.Windows.Forms.Grid
         public GridStyleInfo Info { get { return model[RowIndex, ColIndex]; } }
         /// <summary>The style of the current cell (Info), under the name the report screens use.</summary>
         public GridStyleInfo Parent { get { return Info; } }
+        /// <summary>The text of the current cell.</summary>
+        public string Text { get { return Info.Text; } }
         public CollapsingStateStyleInfo CollapsingState { get; private set; }
         public bool IsEditing { get { return Grid != null && Grid.IsEditing; } }
         public GridCellRendererBase Renderer { get { return Grid == null ? null : Grid.TextRenderer; } }

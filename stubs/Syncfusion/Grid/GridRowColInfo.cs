@@ -20,6 +20,12 @@ namespace Syncfusion.Windows.Forms.Grid
         }
         public bool VisibleInGridControl { get { return !Hidden; } set { Hidden = !value; } }
         public bool AllowCollapsing { get; set; }
+        /// <summary>The row's (column's) outline level, as Rows.GroupLevel[i] holds it.</summary>
+        public int GroupLevel
+        {
+            get { return (row ? model.Rows : model.Cols).GroupLevel[Index]; }
+            set { (row ? model.Rows : model.Cols).GroupLevel[Index] = value; }
+        }
 
         /// <summary>The header cell's text (row 0 of a column, column 0 of a row).</summary>
         public string Caption
@@ -51,6 +57,16 @@ namespace Syncfusion.Windows.Forms.Grid
         /// <summary>The pick list offered in the column.</summary>
         public StringCollection LookUp { get; } = new StringCollection();
         public object Tag { get; set; }
+        /// <summary>The background of the row's (column's) cells; setting it paints each of them.</summary>
+        public System.Drawing.Color BackColor
+        {
+            get { return row ? model[Index, 1].BackColor : model[1, Index].BackColor; }
+            set
+            {
+                int n = row ? model.ColCount : model.RowCount;
+                for (int i = 0; i <= n; i++) (row ? model[Index, i] : model[i, Index]).BackColor = value;
+            }
+        }
         /// <summary>The cells of this row, by column.</summary>
         public GridRowCells Cells { get { return new GridRowCells(model, Index); } }
     }
