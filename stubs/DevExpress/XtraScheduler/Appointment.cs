@@ -15,5 +15,6 @@ namespace DevExpress.XtraScheduler
         public DateTime Start { get; set; }
         public DateTime End { get; set; }
         public bool AllDay { get; set; }
+        public CustomFieldCollection CustomFields { get; } = new CustomFieldCollection();
     }
 }
