@@ -18,6 +18,28 @@ Public Module General
 
     End Sub
 
+    ''' <summary>Standard set-up of a payroll form: its own shortcut keys see each key first.</summary>
+    Friend Sub frmSetup(ByVal frm As Form)
+        frm.KeyPreview = True
+    End Sub
+
+    ''' <summary>Shows message to the user as an error.</summary>
+    Friend Sub MessageError(ByVal message As String)
+        MessageBox.Show(message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+    End Sub
+
+    ''' <summary>Empties the text boxes inside container, also in its inner panels.</summary>
+    Friend Sub ResetTextBox(ByVal container As Control)
+        For Each c As Control In container.Controls
+            If TypeOf c Is TextBoxBase Then c.Text = "" Else ResetTextBox(c)
+        Next
+    End Sub
+
+    ''' <summary>Removes every appointment from the scheduler's storage.</summary>
+    Friend Sub ClearScheduler(ByVal scheduler As DevExpress.XtraScheduler.SchedulerControl)
+        scheduler.Storage.Appointments.Clear()
+    End Sub
+
     Friend Function ReturnInteger(ByVal bValue As Boolean) As Short
         'Function to convert boolean to integer
 

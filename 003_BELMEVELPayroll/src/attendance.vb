@@ -121,7 +121,7 @@ Public Class Attendance
                                      ByVal UnitID As Integer, _
                                      ByVal ClassDtlsID As Integer)
 
-        Dim pParmArray(12) As SqlClient.SqlParameter
+        Dim pParmArray(11) As SqlClient.SqlParameter
         pParmArray(0) = New SqlClient.SqlParameter("@Dated", CurrentDate)
         pParmArray(1) = New SqlClient.SqlParameter("@EMP_ID", EmpID)
         pParmArray(2) = New SqlClient.SqlParameter("@RESULT", Result)
@@ -162,7 +162,7 @@ Public Class Attendance
                                      ByVal UnitID As Integer, _
                                      ByVal ClassDtlsID As Integer)
 
-        Dim pParmArray(12) As SqlClient.SqlParameter
+        Dim pParmArray(11) As SqlClient.SqlParameter
         pParmArray(0) = New SqlClient.SqlParameter("@Dated", CurrentDate)
         pParmArray(1) = New SqlClient.SqlParameter("@EMP_ID", EmpID)
         pParmArray(2) = New SqlClient.SqlParameter("@RESULT", Result)
@@ -193,7 +193,7 @@ Public Class Attendance
                                             ByVal OutTime As DateTime, _
                                             ByVal IsLocked As Boolean)
 
-        Dim pParmArray(4) As SqlClient.SqlParameter
+        Dim pParmArray(3) As SqlClient.SqlParameter
         pParmArray(0) = New SqlClient.SqlParameter("@D_Attendance_DailyID", ParentID)
         pParmArray(1) = New SqlClient.SqlParameter("@InTime", InTime)
         pParmArray(2) = New SqlClient.SqlParameter("@OutTime", OutTime)
@@ -216,7 +216,7 @@ Public Class Attendance
                                             ByVal ID As Long, _
                                             ByVal IsLocked As Boolean)
 
-        Dim pParmArray(4) As SqlClient.SqlParameter
+        Dim pParmArray(3) As SqlClient.SqlParameter
         pParmArray(0) = New SqlClient.SqlParameter("@ID", ID)
         pParmArray(1) = New SqlClient.SqlParameter("@InTime", InTime)
         pParmArray(2) = New SqlClient.SqlParameter("@OutTime", OutTime)

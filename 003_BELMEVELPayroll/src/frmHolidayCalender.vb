@@ -21,7 +21,7 @@ Public Class frmHolidayCalender
     Private Sub frmWeeklyHoliday_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call frmSetup(Me)
         sControl.Views.DayView.ShowAllDayArea = True
-        sControl.ActiveViewType = ActiveViewType.Day
+        sControl.ActiveViewType = SchedulerViewType.Day
         sControl.Views.DayView.VisibleIntervalCount = 1
         sControl.Views.DayView.HideHoursOutsideWorkInterval = True
         sControl.ActiveView.AllowAppointmentCreate = False
@@ -58,7 +58,7 @@ Public Class frmHolidayCalender
         Dim Holiday As Holiday
         ' Only the date part is compared, so the time of the selection does not matter.
         Holiday = FindHoliday(sControl.SelectionStart.Date)
-        sControl.ActiveViewType = ActiveViewType.Day
+        sControl.ActiveViewType = SchedulerViewType.Day
         If Holiday Is Nothing Then
             pnlEdit.Enabled = True
             CreateMode()
@@ -126,7 +126,7 @@ Public Class frmHolidayCalender
     Private Sub SetHolidays()
 
         With sControl
-            If sControl.ActiveViewType = ActiveViewType.Year Then
+            If sControl.ActiveViewType = SchedulerViewType.Year Then
                 .Start = New System.DateTime(.Start.Year, 1, 1)
             Else
                 .Start = New System.DateTime(.Start.Year, 1, 1)

@@ -15,6 +15,7 @@ namespace DevExpress.XtraScheduler
         public DateTime Start { get; set; }
         public DateTime End { get; set; }
         public bool AllDay { get; set; }
+        public string ReminderInfo { get; set; }
         public CustomFieldCollection CustomFields { get; } = new CustomFieldCollection();
     }
 }

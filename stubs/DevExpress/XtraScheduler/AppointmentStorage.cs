@@ -10,11 +10,19 @@ namespace DevExpress.XtraScheduler
         internal AppointmentStorage(SchedulerStorage owner) { this.owner = owner; }
 
         public AppointmentMappingInfo Mappings { get; } = new AppointmentMappingInfo();
+        public AppointmentCustomFieldMappingCollection CustomFieldMappings { get; } = new AppointmentCustomFieldMappingCollection();
 
         protected override void InsertItem(int index, Appointment item)
         {
             base.InsertItem(index, item);
             owner.RaiseInserted(item);
+        }
+
+        protected override void ClearItems()
+        {
+            var removed = new System.Collections.Generic.List<Appointment>(this);
+            base.ClearItems();
+            foreach (Appointment a in removed) owner.RaiseDeleted(a);
         }
 
         protected override void RemoveItem(int index)

@@ -11,8 +11,11 @@ namespace DevExpress.XtraScheduler
         public DateNavigator()
         {
             MaxSelectionCount = 1;
-            DateSelected += delegate { EditDateModified?.Invoke(this, EventArgs.Empty); };
+            DateSelected += delegate { if (SchedulerControl != null) SchedulerControl.Start = SelectionStart; EditDateModified?.Invoke(this, EventArgs.Empty); };
         }
+
+        /// <summary>The scheduler that shows the chosen date.</summary>
+        public SchedulerControl SchedulerControl { get; set; }
 
         public event EventHandler EditDateModified;
 

@@ -22,6 +22,32 @@ namespace DevExpress.XtraScheduler
             Columns.Add("Subject", 200);
             Columns.Add("Location", 120);
             ActiveView = new SchedulerViewBase(this);
+            Views = new SchedulerViewRepository(this);
+            for (int i = 0; i < 16; i++) SmallImages.Images.Add(new System.Drawing.Bitmap(16, 16));
+        }
+
+        public SchedulerViewRepository Views { get; private set; }
+        public DayView DayView { get { return Views.DayView; } }
+        public WorkDaysCollection WorkDays { get; } = new WorkDaysCollection();
+        /// <summary>The scheduler's small images (blank placeholders).</summary>
+        public ImageList SmallImages { get; } = new ImageList();
+        public object MenuManager { get; set; }
+
+        /// <summary>The appointments of the selected rows.</summary>
+        public System.Collections.Generic.List<Appointment> SelectedAppointments
+        {
+            get
+            {
+                var list = new System.Collections.Generic.List<Appointment>();
+                foreach (ListViewItem item in SelectedItems) list.Add((Appointment)item.Tag);
+                return list;
+            }
+        }
+
+        /// <summary>The start of the first selected appointment, else the first day shown.</summary>
+        public DateTime SelectionStart
+        {
+            get { return SelectedItems.Count > 0 ? ((Appointment)SelectedItems[0].Tag).Start : start; }
         }
 
         public event EventHandler ActiveViewChanged;
@@ -65,12 +91,15 @@ namespace DevExpress.XtraScheduler
                 case SchedulerViewType.WorkWeek: to = from.AddDays(5); break;
                 case SchedulerViewType.Month: to = from.AddMonths(1); break;
                 case SchedulerViewType.Timeline: to = from.AddDays(14); break;
+                case SchedulerViewType.Year: to = from.AddYears(1); break;
                 default: to = from.AddDays(7); break;
             }
             foreach (Appointment a in storage.Appointments)
             {
                 if (a.End < from || a.Start >= to) continue;
                 var item = new ListViewItem(new[] { a.Start.ToString("g"), a.End.ToString("g"), a.Subject, a.Location }) { Tag = a };
+                var colored = storage.Appointments as SchedulerStorageAppointments;
+                if (colored != null) { item.ForeColor = colored.GetAppointmentColor(a); item.BackColor = colored.GetAppointmentBackground(a); }
                 Items.Add(item);
             }
         }

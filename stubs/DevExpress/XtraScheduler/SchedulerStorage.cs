@@ -12,7 +12,7 @@ namespace DevExpress.XtraScheduler
     {
         private const string DateFormat = "yyyyMMdd'T'HHmmss";
 
-        public SchedulerStorage() { Appointments = new AppointmentStorage(this); }
+        public SchedulerStorage() { Appointments = new SchedulerStorageAppointments(this); }
         public SchedulerStorage(IContainer container) : this() { container?.Add(this); }
 
         public AppointmentStorage Appointments { get; private set; }

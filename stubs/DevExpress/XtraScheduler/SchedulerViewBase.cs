@@ -9,6 +9,9 @@ namespace DevExpress.XtraScheduler
         private readonly SchedulerControl control;
         internal SchedulerViewBase(SchedulerControl control) { this.control = control; }
 
+        public bool AllowAppointmentCreate { get; set; } = true;
+        public bool AllowAppointmentResize { get; set; } = true;
+
         public void GoToToday() { control.Start = DateTime.Today; }
     }
 }

@@ -8,5 +8,6 @@ namespace DevExpress.XtraScheduler
         public TimeOfDayInterval(TimeSpan start, TimeSpan end) { Start = start; End = end; }
         public TimeSpan Start { get; private set; }
         public TimeSpan End { get; private set; }
+        public WeekDaysRange WeekDays { get; } = new WeekDaysRange();
     }
 }

@@ -85,6 +85,8 @@ namespace DevExpress.XtraTreeList
         public event GetStateImageEventHandler GetStateImage;
         public event GetCustomNodeCellStyleEventHandler NodeCellStyle;
 
+        public void SetFocusedNode(Nodes.TreeListNode node) { FocusedNode = node; }
+
         public Nodes.TreeListNode FocusedNode
         {
             get { return SelectedNode as Nodes.TreeListNode; }

@@ -10,6 +10,8 @@ namespace DevExpress.XtraTreeList
 
         public bool ShowColumns { get; set; } = true;
         public bool ShowIndicator { get; set; } = true;
+        public bool ShowHorzLines { get; set; } = true;
+        public bool ShowVertLines { get; set; } = true;
 
         public bool ShowCheckBoxes
         {

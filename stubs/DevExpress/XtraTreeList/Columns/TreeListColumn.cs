@@ -8,6 +8,7 @@ namespace DevExpress.XtraTreeList.Columns
         public TreeListColumn(string fieldName) { FieldName = fieldName; }
         public string FieldName { get; set; }
         public string Caption { get; set; }
+        public string Name { get; set; }
         public DevExpress.Utils.FormatInfo Format { get; } = new DevExpress.Utils.FormatInfo();
         public TreeListOptionsColumn OptionsColumn { get; } = new TreeListOptionsColumn();
         public int Width { get; set; } = 75;

@@ -27,5 +27,47 @@ namespace DevExpress.XtraTreeList.Nodes
         {
             return Values != null && columnIndex >= 0 && columnIndex < Values.Length ? Values[columnIndex] : null;
         }
+
+        private System.Collections.Generic.Dictionary<string, object> named;
+
+        /// <summary>The position among the tree list's columns of column (an index, a column or a
+        /// field name); -1 when it is none of them.</summary>
+        private int IndexOf(object column)
+        {
+            if (column is int) return (int)column;
+            var list = TreeView as TreeList;
+            if (list == null) return -1;
+            if (column is Columns.TreeListColumn) return list.Columns.IndexOf((Columns.TreeListColumn)column);
+            return list.Columns.FindIndex(c => c.FieldName == System.Convert.ToString(column));
+        }
+
+        /// <summary>The node's value in column (an index, a column or a field name); a name that is
+        /// no column gives the value SetValue kept under it.</summary>
+        public object GetValue(object column)
+        {
+            int i = IndexOf(column);
+            if (i >= 0) return GetValue(i);
+            object v = null;
+            if (named != null) named.TryGetValue(System.Convert.ToString(column), out v);
+            return v;
+        }
+
+        /// <summary>Sets the node's value in column (an index, a column or a field name); a name that
+        /// is no column keeps the value under that name.</summary>
+        public void SetValue(object column, object value)
+        {
+            int i = IndexOf(column);
+            if (i >= 0)
+            {
+                object[] values = Values ?? new object[0];
+                if (i >= values.Length) System.Array.Resize(ref values, i + 1);
+                values[i] = value;
+                Values = values;
+                if (i == 0) Text = System.Convert.ToString(value);
+                return;
+            }
+            if (named == null) named = new System.Collections.Generic.Dictionary<string, object>();
+            named[System.Convert.ToString(column)] = value;
+        }
     }
 }
