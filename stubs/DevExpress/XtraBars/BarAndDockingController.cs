@@ -14,6 +14,7 @@ namespace DevExpress.XtraBars
         public object Images { get; set; }
         public string PaintStyleName { get; set; } = "Default";
         public BarManagerAppearances AppearancesBar { get; } = new BarManagerAppearances();
+        public Docking.DockManagerAppearances AppearancesDocking { get; } = new Docking.DockManagerAppearances();
 
         public void BeginInit() { }
         public void EndInit() { }

@@ -19,6 +19,8 @@ namespace DevExpress.XtraBars
         public int Id { get; set; }
         public string Name { get; set; }
         public string Hint { get; set; }
+        public DevExpress.Utils.AppearanceObject Appearance { get; } = new DevExpress.Utils.AppearanceObject();
+        public string ShortcutKeyDisplayString { get; set; }
         public int ImageIndex { get; set; } = -1;
         public object Tag { get; set; }
         public BarManager Manager { get; internal set; }

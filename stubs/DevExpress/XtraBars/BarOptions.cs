@@ -14,5 +14,6 @@ namespace DevExpress.XtraBars
         public bool RotateWhenVertical { get; set; } = true;
         public bool UseWholeRow { get; set; }
         public bool DisableClose { get; set; }
+        public bool AllowDelete { get; set; }
     }
 }

@@ -9,6 +9,7 @@ namespace DevExpress.XtraBars
         public string Caption { get; set; }
         public LinkPersistInfo(BarItem item) : this(item, false) { }
         public LinkPersistInfo(BarItem item, bool beginGroup) { Item = item; BeginGroup = beginGroup; }
+        public LinkPersistInfo(BarItem item, bool beginGroup, bool visible, bool mostRecentlyUsed) : this(item, beginGroup) { }
 
         public BarItem Item { get; set; }
         public bool BeginGroup { get; set; }

@@ -50,6 +50,8 @@ namespace DevExpress.XtraGrid
         public ViewRepositoryCollection ViewCollection { get; } = new ViewRepositoryCollection();
         public GridLevelNode LevelTree { get; private set; }
         public List<RepositoryItem> RepositoryItems { get; } = new List<RepositoryItem>();
+        /// <summary>The views of the grid (the MainView shows the rows).</summary>
+        public List<BaseView> Views { get; } = new List<BaseView>();
         public bool UseEmbeddedNavigator { get; set; }
         public GridControlNavigator EmbeddedNavigator { get; } = new GridControlNavigator();
         public DevExpress.LookAndFeel.UserLookAndFeel LookAndFeel { get; } = new DevExpress.LookAndFeel.UserLookAndFeel();

@@ -20,6 +20,15 @@ namespace DevExpress.XtraBars.Ribbon
         public int MaxItemId { get; set; }
         public int OptionsMenuMinWidth { get; set; }
         public int RecommendedRibbonHeight { get; set; }
+        public Orientation Orientation { get; set; }
+        public RibbonControlStyle RibbonStyle { get; set; }
+        public DevExpress.Utils.DefaultBoolean ShowApplicationButton { get; set; }
+        public DevExpress.Utils.DefaultBoolean ShowExpandCollapseButton { get; set; }
+        public ShowPageHeadersMode ShowPageHeadersMode { get; set; }
+        public bool ShowToolbarCustomizeItem { get; set; } = true;
+        public RibbonControlButtons VisibleButtons { get; set; }
+        /// <summary>The quick access toolbar (its links are only stored).</summary>
+        public RibbonQuickAccessToolbar Toolbar { get; } = new RibbonQuickAccessToolbar();
 
         public RibbonPage SelectedPage
         {
