@@ -40,13 +40,6 @@ Public Module General
         scheduler.Storage.Appointments.Clear()
     End Sub
 
-    ''' <summary>The program's main window (the MDI container that is open); Nothing before it opens.</summary>
-    Friend ReadOnly Property objMainForm() As Form
-        Get
-            Return Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.IsMdiContainer)
-        End Get
-    End Property
-
     Friend Function ReturnInteger(ByVal bValue As Boolean) As Short
         'Function to convert boolean to integer
 

@@ -60,7 +60,7 @@ Namespace UI
             Try
 
             Catch exp As Exception
-                logFile.ToClass("frmGallery.AfterMasterSave", exp.Message & exp.StackTrace, Enums.LogEntryType.Error)
+                log.ToClass("frmGallery.AfterMasterSave", exp.Message & exp.StackTrace, Enums.LogEntryType.Error)
             Finally
 
             End Try
@@ -70,7 +70,7 @@ Namespace UI
             Try
 
             Catch exp As Exception
-                logFile.ToClass("frmGallery.AfterMasterDelete", exp.Message & exp.StackTrace, Enums.LogEntryType.Error)
+                log.ToClass("frmGallery.AfterMasterDelete", exp.Message & exp.StackTrace, Enums.LogEntryType.Error)
             Finally
 
             End Try
@@ -80,7 +80,7 @@ Namespace UI
             Try
 
             Catch exp As Exception
-                logFile.ToClass("frmGallery.AfterVoucherDelete", exp.Message & exp.StackTrace, Enums.LogEntryType.Error)
+                log.ToClass("frmGallery.AfterVoucherDelete", exp.Message & exp.StackTrace, Enums.LogEntryType.Error)
             Finally
 
             End Try
@@ -91,7 +91,7 @@ Namespace UI
             Try
 
             Catch exp As Exception
-                logFile.ToClass("frmGallery.AfterVoucherSave", exp.Message & exp.StackTrace, Enums.LogEntryType.Error)
+                log.ToClass("frmGallery.AfterVoucherSave", exp.Message & exp.StackTrace, Enums.LogEntryType.Error)
             Finally
 
             End Try
@@ -101,10 +101,10 @@ Namespace UI
             Try
 
             Catch exp As Exception
-                logFile.ToClass("frmGallery.AfterActiveCompanyChanged", exp.Message & exp.StackTrace, Enums.LogEntryType.Error)
+                log.ToClass("frmGallery.AfterActiveCompanyChanged", exp.Message & exp.StackTrace, Enums.LogEntryType.Error)
             Finally
 
-                logFile.MethodExit()
+                log.MethodExit()
             End Try
         End Sub
 
@@ -116,12 +116,12 @@ Namespace UI
 
         Private Sub frmGallery_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
             Try
-                logFile.VerboseMethodEntry()
+                log.VerboseMethodEntry()
 
             Catch exp As Exception
-                logFile.ToClass("frmMastersGallery.frmMastersGallery_Activated", exp.Message & exp.StackTrace, Enums.LogEntryType.Error)
+                log.ToClass("frmMastersGallery.frmMastersGallery_Activated", exp.Message & exp.StackTrace, Enums.LogEntryType.Error)
             Finally
-                logFile.VerboseMethodExit()
+                log.VerboseMethodExit()
             End Try
         End Sub
 
@@ -226,7 +226,7 @@ Namespace UI
 
             Catch exp As Exception
                 BELMEVEL.sb.Messages.DisplayError(exp.Message)
-                logFile.ToClass("frmGallery.grd_ItemClicked", exp.Message & exp.StackTrace, Enums.LogEntryType.Error)
+                log.ToClass("frmGallery.grd_ItemClicked", exp.Message & exp.StackTrace, Enums.LogEntryType.Error)
             Finally
 
             End Try
@@ -253,17 +253,6 @@ Namespace UI
 
 
 
-        End Sub
-
-        ''' <summary>
-        ''' Fills the gallery with the items of its kind: masters, reports, or the data-entry items.
-        ''' </summary>
-        Private Sub LoadReports()
-            Select Case mGallery
-                Case Enums.eGallery.Masters : LoadMasterItems()
-                Case Enums.eGallery.Reports : LoadReportItems()
-                Case Else : LoadOtherItems()
-            End Select
         End Sub
 
         Private Sub LoadReportItems()

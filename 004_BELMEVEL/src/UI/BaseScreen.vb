@@ -26,9 +26,6 @@ Public Class BaseScreen
     Private bDrawDropDownArrow As Boolean
 
 #Region " Properties "
-    ''' <summary>The feature the screen shows (stored).</summary>
-    Public Property CurrentFeature() As Object
-
     <Category("Behavior")> _
     Public Property DrawDropDownArrow() As Boolean
         Get

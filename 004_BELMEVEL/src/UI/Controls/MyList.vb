@@ -24,14 +24,6 @@ Public Class MyList
 
     End Sub
 
-    ''' <summary>Colours and height of the band drawn behind the list's title (stored).</summary>
-    Public Property BandColor() As Color
-    Public Property OppositeBandColor() As Color
-    Public Property OppositeForeColor() As Color
-    Public Property BandHeight() As Integer
-    ''' <summary>The images the rows show.</summary>
-    Public Property ImageList() As ImageList
-
     Private mMaxItemWidth As Integer
 
     Public Property MaxItemWidth() As Integer
