@@ -40,6 +40,26 @@ Public Module General
         scheduler.Storage.Appointments.Clear()
     End Sub
 
+    ''' <summary>Lists the rows of view in combo: the text from displayMember, the value from valueMember.</summary>
+    Friend Sub FillComboFromView(ByVal combo As ComboBox, ByVal view As BaseView, ByVal displayMember As String, ByVal valueMember As String)
+        combo.DisplayMember = displayMember
+        combo.ValueMember = valueMember
+        combo.DataSource = view.DataView
+    End Sub
+
+    ''' <summary>The value (not the text) of the item chosen in combo; Nothing when none is chosen.</summary>
+    Friend Function ReadFromComboValue(ByVal combo As ComboBox) As Object
+        Return combo.SelectedValue
+    End Function
+
+    ''' <summary>What the user entered in an input control: a check box gives its checked state, any
+    ''' other control its text.</summary>
+    Friend Function ReadFromTextBoxValue(ByVal input As Control) As Object
+        Dim check As CheckBox = TryCast(input, CheckBox)
+        If check IsNot Nothing Then Return check.Checked
+        Return input.Text
+    End Function
+
     Friend Function ReturnInteger(ByVal bValue As Boolean) As Short
         'Function to convert boolean to integer
 

@@ -8,6 +8,10 @@ Public Class MasterBaseNew
     Implements Common.INavigate
     Implements IActiveCompany
 
+    ''' <summary>True while a derived screen sets itself up, so its change handlers ignore the values
+    ''' it fills in.</summary>
+    Public Property Initializing As Boolean
+
     Public Event InsertCommonTasks(ByVal sender As Object)
 
     ''' <summary>
