@@ -39,7 +39,7 @@ Partial Friend Class BaseMasterReports
     ''' </summary>
     Private Sub UpdateDataSource()
         rptMaster = PayrollFactory.Instance.GetReport(0)
-        grd.DataSource = rptMaster.GetDetails()
+        grd.DataSource = rptMaster.GetReport()
     End Sub
     Private Sub DrillDown()
         rptMaster = PayrollFactory.Instance.GetReport(0)
@@ -57,71 +57,71 @@ Partial Friend Class BaseMasterReports
     ''' </summary>
     Private Sub NavAttendance_LinkClicked(ByVal sender As System.Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavAttendance.LinkClicked
         rptMaster = PayrollFactory.Instance.GetReport(MasterEnum.AttendanceTypes)
-        grd.DataSource = rptMaster.GetDetails()
+        grd.DataSource = rptMaster.GetReport()
         lblTitle.Text = NavAttendance.Caption
     End Sub
 
     Private Sub NavCategory_LinkClicked(ByVal sender As System.Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavCategory.LinkClicked
         rptMaster = PayrollFactory.Instance.GetReport(MasterEnum.Category)
-        grd.DataSource = rptMaster.GetDetails()
+        grd.DataSource = rptMaster.GetReport()
         lblTitle.Text = NavCategory.Caption
     End Sub
 
     Private Sub NavDepartment_LinkClicked(ByVal sender As System.Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavDepartment.LinkClicked
         rptMaster = PayrollFactory.Instance.GetReport(MasterEnum.Department)
-        grd.DataSource = rptMaster.GetDetails()
+        grd.DataSource = rptMaster.GetReport()
         lblTitle.Text = NavDepartment.Caption
     End Sub
 
     Private Sub NavDesignation_LinkClicked(ByVal sender As System.Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavDesignation.LinkClicked
         rptMaster = PayrollFactory.Instance.GetReport(MasterEnum.Designation)
-        grd.DataSource = rptMaster.GetDetails()
+        grd.DataSource = rptMaster.GetReport()
         lblTitle.Text = NavDesignation.Caption
     End Sub
 
     Private Sub NavLeave_LinkClicked(ByVal sender As System.Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavLeave.LinkClicked
         rptMaster = PayrollFactory.Instance.GetReport(MasterEnum.LeaveTypes)
-        grd.DataSource = rptMaster.GetDetails()
+        grd.DataSource = rptMaster.GetReport()
         lblTitle.Text = NavLeave.Caption
     End Sub
 
     Private Sub NavLoan_LinkClicked(ByVal sender As System.Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavLoan.LinkClicked
         rptMaster = PayrollFactory.Instance.GetReport(MasterEnum.LoanTypes)
-        grd.DataSource = rptMaster.GetDetails()
+        grd.DataSource = rptMaster.GetReport()
         lblTitle.Text = NavLoan.Caption
     End Sub
 
     Private Sub NavLocation_LinkClicked(ByVal sender As System.Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavLocation.LinkClicked
         rptMaster = PayrollFactory.Instance.GetReport(MasterEnum.Location)
-        grd.DataSource = rptMaster.GetDetails()
+        grd.DataSource = rptMaster.GetReport()
         lblTitle.Text = NavLocation.Caption
     End Sub
 
     Private Sub NavHoliday_LinkClicked(ByVal sender As System.Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavHoliday.LinkClicked
         rptMaster = PayrollFactory.Instance.GetReport(MasterEnum.HolidayTypes)
-        grd.DataSource = rptMaster.GetDetails()
+        grd.DataSource = rptMaster.GetReport()
         lblTitle.Text = NavHoliday.Caption
     End Sub
 
     Private Sub NavWeeklyOff_LinkClicked(ByVal sender As System.Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavWeeklyOff.LinkClicked
         rptMaster = PayrollFactory.Instance.GetReport(MasterEnum.WeeklyOff)
-        grd.DataSource = rptMaster.GetDetails()
+        grd.DataSource = rptMaster.GetReport()
         lblTitle.Text = NavWeeklyOff.Caption
     End Sub
 
     Private Sub NavGrade_LinkClicked(ByVal sender As System.Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavGrade.LinkClicked
         rptMaster = PayrollFactory.Instance.GetReport(MasterEnum.Grade)
-        grd.DataSource = rptMaster.GetDetails()
+        grd.DataSource = rptMaster.GetReport()
         lblTitle.Text = NavGrade.Caption
     End Sub
     Private Sub NavAllowance_LinkClicked(ByVal sender As System.Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavAllowance.LinkClicked
         rptMaster = PayrollFactory.Instance.GetReport(MasterEnum.AllowanceType)
-        grd.DataSource = rptMaster.GetDetails()
+        grd.DataSource = rptMaster.GetReport()
         lblTitle.Text = NavAllowance.Caption
     End Sub
     Private Sub NavDeductions_LinkClicked(ByVal sender As System.Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavDeductions.LinkClicked
         rptMaster = PayrollFactory.Instance.GetReport(MasterEnum.DeductionsType)
-        grd.DataSource = rptMaster.GetDetails()
+        grd.DataSource = rptMaster.GetReport()
         lblTitle.Text = NavDeductions.Caption
     End Sub
     ''' <summary>
@@ -129,19 +129,19 @@ Partial Friend Class BaseMasterReports
     ''' </summary>
     Private Sub NavEmployee_LinkClicked(ByVal sender As System.Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavEmployee.LinkClicked
         rptMaster = PayrollFactory.Instance.GetReport(0)
-        grd.DataSource = rptMaster.GetDetails()
+        grd.DataSource = rptMaster.GetReport()
         lblTitle.Text = NavEmployee.Caption
     End Sub
 
     Private Sub NavEmpClass_LinkClicked(ByVal sender As System.Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavEmpClass.LinkClicked
         rptMaster = PayrollFactory.Instance.GetReport(0)
-        grd.DataSource = rptMaster.GetDetails()
+        grd.DataSource = rptMaster.GetReport()
         lblTitle.Text = NavEmpClass.Caption
     End Sub
 
     Private Sub NavEmpLoan_LinkClicked(ByVal sender As System.Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs)
         rptMaster = PayrollFactory.Instance.GetReport(0)
-        grd.DataSource = rptMaster.GetDetails()
+        grd.DataSource = rptMaster.GetReport()
         lblTitle.Text = Me.NavGroupEmployeeDetails.Caption
     End Sub
 #End Region

@@ -34,6 +34,11 @@ Public Interface ILeave
 
 #End Region
 
+    ''' <summary>The record's key as the screens set it before Reload, Save or Delete.</summary>
+    Property ID() As Integer
+    ''' <summary>True when the last Reload, Save or Delete left error messages.</summary>
+    ReadOnly Property HasErrors() As Boolean
+
     ReadOnly Property View() As ILeaveView
 
 #End Region

@@ -24,6 +24,11 @@ Public Interface ILoan
 
 #End Region
 
+    ''' <summary>The record's key as the screens set it before Reload, Save or Delete.</summary>
+    Property ID() As Integer
+    ''' <summary>True when the last Reload, Save or Delete left error messages.</summary>
+    ReadOnly Property HasErrors() As Boolean
+
     ReadOnly Property View() As ILoanView
 
 End Interface

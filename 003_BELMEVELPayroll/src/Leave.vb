@@ -33,6 +33,22 @@ Public Class Leave
 
 #Region " Properties "
 
+    Private m_ID As Integer
+    Public Property ID() As Integer Implements ILeave.ID
+        Get
+            Return m_ID
+        End Get
+        Set(ByVal value As Integer)
+            m_ID = value
+        End Set
+    End Property
+
+    Public ReadOnly Property HasErrors() As Boolean Implements ILeave.HasErrors
+        Get
+            Return ErrorMessages IsNot Nothing AndAlso ErrorMessages.Count > 0
+        End Get
+    End Property
+
     ''' <summary>
     ''' Shadows hides the base View member, so callers reach the leave-specific view interface
     ''' rather than the general one.

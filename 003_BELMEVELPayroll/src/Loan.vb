@@ -31,6 +31,22 @@ Public Class Loan
 
 #Region " Properties "
 
+    Private m_ID As Integer
+    Public Property ID() As Integer Implements ILoan.ID
+        Get
+            Return m_ID
+        End Get
+        Set(ByVal value As Integer)
+            m_ID = value
+        End Set
+    End Property
+
+    Public ReadOnly Property HasErrors() As Boolean Implements ILoan.HasErrors
+        Get
+            Return ErrorMessages IsNot Nothing AndAlso ErrorMessages.Count > 0
+        End Get
+    End Property
+
     ''' <summary>
     ''' Shadows hides the base View member, so callers reach the loan-specific view interface.
     ''' </summary>

@@ -31,6 +31,22 @@ Public Class Location
 #End Region
 
 #Region " Properties "
+    Private m_ID As Integer
+    Public Property ID() As Integer Implements ILocation.ID
+        Get
+            Return m_ID
+        End Get
+        Set(ByVal value As Integer)
+            m_ID = value
+        End Set
+    End Property
+
+    Public ReadOnly Property HasErrors() As Boolean Implements ILocation.HasErrors
+        Get
+            Return ErrorMessages IsNot Nothing AndAlso ErrorMessages.Count > 0
+        End Get
+    End Property
+
     ''' <summary>
     ''' Shadows hides the base View member, so callers reach the location-specific view
     ''' interface.

@@ -83,18 +83,18 @@ Friend Class frmLeave : Inherits MasterBaseNew : Implements IDataEntry, IWindowI
         Dim l As ILeave = TCModel.CreateClass(GetType(ILeave))
         ID = ReadFromComboValue(cmbUnderView)
         l.ID = ReadFromComboValue(cmbUnderView)
-        l.Fetch()
+        l.Reload()
         If Not l.HasErrors Then
 
-            Me.TxtLeaveName.Text = l.LeaveName
-            Me.TxtMin.Value = l.Opening
-            Me.TxtMax.Value = l.MaxLeaves
+            Me.TxtLeaveName.Text = l.Name
+            Me.TxtMin.Value = l.MinimumLeave
+            Me.TxtMax.Value = l.MaximumLeave
             Me.ChkCf.Checked = l.CarryForward
-            Me.TxtMaxCF.Value = l.MaxCarryForward
-            Me.ChkEncash.Checked = l.DeclarationRequired
-            Me.TxtMaxEncash.Value = l.MaxEncash
+            Me.TxtMaxCF.Value = l.MaximumCarryForward
+            Me.ChkEncash.Checked = l.Encashment
+            Me.TxtMaxEncash.Value = l.MaximumEncashment
             Me.ChkHalfDay.Checked = l.Halfday
-            Me.TxtAddRate.Value = l.AdditionalRate
+            Me.TxtAddRate.Value = l.AddRate
         End If
         ' This runs whether or not the fetch succeeded.
         EmptyFill()
@@ -108,17 +108,17 @@ Friend Class frmLeave : Inherits MasterBaseNew : Implements IDataEntry, IWindowI
         Dim l As ILeave = TCModel.CreateClass(GetType(ILeave))
         l.ID = ReadFromComboValue(cmbUnderView)
 
-        l.Fetch()
+        l.Reload()
         l.ID = ReadFromComboValue(cmbUnderView)
-        l.LeaveName = Me.TxtLeaveName.Text
-        l.Opening = Me.TxtMin.Value
-        l.MaxLeaves = Me.TxtMax.Value
+        l.Name = Me.TxtLeaveName.Text
+        l.MinimumLeave = Me.TxtMin.Value
+        l.MaximumLeave = Me.TxtMax.Value
         l.CarryForward = Me.ChkCf.Checked
-        l.MaxCarryForward = Me.TxtMaxCF.Value
+        l.MaximumCarryForward = Me.TxtMaxCF.Value
         l.Halfday = Me.ChkHalfDay.Checked
-        l.DeclarationRequired = Me.ChkEncash.Checked
-        l.MaxEncash = Me.TxtMaxEncash.Value
-        l.AdditionalRate = Me.TxtAddRate.Value
+        l.Encashment = Me.ChkEncash.Checked
+        l.MaximumEncashment = Me.TxtMaxEncash.Value
+        l.AddRate = Me.TxtAddRate.Value
         l.Save()
         ' The form reloads only after a clean save. On error, the user's edits stay on screen and
         ' False is returned.

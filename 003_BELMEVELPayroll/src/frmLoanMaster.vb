@@ -71,10 +71,10 @@ Friend Class frmLoanMaster : Inherits MasterBaseNew : Implements IDataEntry, IWi
 
         ID = ReadFromComboValue(cmbUnderView)
         c.ID = ReadFromComboValue(cmbUnderView)
-        c.Fetch()
+        c.Reload()
         If Not c.HasErrors Then
 
-            Me.TxtName.Text = c.DisplayName
+            Me.TxtName.Text = c.LoanName
         End If
         EmptyFill()
     End Sub
@@ -92,9 +92,9 @@ Friend Class frmLoanMaster : Inherits MasterBaseNew : Implements IDataEntry, IWi
         Dim c As ILoan = TCModel.CreateClass(GetType(ILoan))
         c.ID = ReadFromComboValue(cmbUnderView)
 
-        c.Fetch()
+        c.Reload()
         c.ID = ReadFromComboValue(cmbUnderView)
-        c.DisplayName = Me.TxtName.Text
+        c.LoanName = Me.TxtName.Text
         c.Save()
         ' Reload only after a clean save. On error, the typed name stays and False is returned.
         If Not c.HasErrors Then

@@ -73,7 +73,7 @@ Friend Class frmLocationMaster : Inherits MasterBaseNew : Implements IDataEntry,
 
         ID = ReadFromComboValue(cmbUnderView)
         i.ID = ReadFromComboValue(cmbUnderView)
-        i.Fetch()
+        i.Reload()
         If Not i.HasErrors Then
 
             Me.TxtName.Text = i.Name
@@ -95,7 +95,7 @@ Friend Class frmLocationMaster : Inherits MasterBaseNew : Implements IDataEntry,
         Dim i As ILocation = TCModel.CreateClass(GetType(ILocation))
         i.ID = ReadFromComboValue(cmbUnderView)
 
-        i.Fetch()
+        i.Reload()
         i.ID = ReadFromComboValue(cmbUnderView)
         i.Name = Me.TxtName.Text
         i.Save()

@@ -12,6 +12,25 @@ Public Class MasterBaseNew
     ''' it fills in.</summary>
     Public Property Initializing As Boolean
 
+    ''' <summary>The values the user changed on the form, by control name (ChangeOnFormValue).</summary>
+    Protected ReadOnly FormValues As New Dictionary(Of String, Object)
+
+    ''' <summary>Records that the control named controlName now holds newValue.</summary>
+    Protected Sub ChangeOnFormValue(ByVal controlName As String, ByVal newValue As Object)
+        FormValues(controlName) = newValue
+    End Sub
+
+    ''' <summary>Guess: starts a fresh map of the form's read/written values (forgets recorded
+    ''' changes); the screens call it once their controls are filled.</summary>
+    Protected Sub MapReadWrite()
+        FormValues.Clear()
+    End Sub
+
+    ''' <summary>Guess: shows the record's name (title) in frm's caption when there is one.</summary>
+    Protected Sub ManageTitle(ByVal title As String, ByVal frm As Form)
+        If title <> "" Then frm.Text = title
+    End Sub
+
     Public Event InsertCommonTasks(ByVal sender As Object)
 
     ''' <summary>
