@@ -68,19 +68,41 @@ Public MustInherit Class BaseMasterEntity
 #Region " Constructors "
     Public Sub New(ByVal _view As BaseView, ByVal row As System.Data.DataRow)
         MyBase.New()
-
+        m_View = _view
     End Sub
 
     Public Sub New(ByVal _view As BaseView)
         MyBase.New()
-
+        m_View = _view
     End Sub
 
 #End Region
 
 #Region " Variables "
 
+    Private m_View As BaseView
+    Private m_IsDisposed As Boolean
+
 #End Region
+
+    ''' <summary>The view this entity was made from (Nothing for a new one made alone).</summary>
+    Protected ReadOnly Property View() As BaseView
+        Get
+            Return m_View
+        End Get
+    End Property
+
+    ''' <summary>True once Dispose has run.</summary>
+    Protected ReadOnly Property IsDisposed() As Boolean
+        Get
+            Return m_IsDisposed
+        End Get
+    End Property
+
+    ''' <summary>Marks the entity as changed, so that Save writes it.</summary>
+    Protected Sub MarkAsDirty()
+        bDirty = True
+    End Sub
 
 #Region " Properties "
 
@@ -178,7 +200,7 @@ Public MustInherit Class BaseMasterEntity
     ''' Overrides the BaseEntity overload, so further subclasses override this one in turn.
     ''' </summary>
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-
+        m_IsDisposed = True
     End Sub
 
 #End Region

@@ -10,6 +10,10 @@ Public Interface IPayRollCategoryView
 #Region " Methods "
 
     Function CreateCategory() As IPayRollCategory
+    ''' <summary>Copies the values shown on the category screen into the view's category.</summary>
+    Sub SetEntityFromView()
+    ''' <summary>Saves the view's category to the database.</summary>
+    Sub Save()
 
 #End Region
 

@@ -12,6 +12,8 @@ Public Interface IPaymentHeadView
 
     Function CreatePaymentHeads() As IPaymentHead
     Function GetXML() As String
+    ''' <summary>Saves the payment heads held in the view to the database.</summary>
+    Sub Save()
 
 #End Region
 

@@ -56,6 +56,76 @@ Public Class PaymentHead
 	End Sub
 #End Region
 
+#Region " Stored values "
+	Private _ledgerID As Integer
+	Private _remoteID As String
+	Private _alterID As Integer
+	Private _name As String
+	Private _abbreviation As String
+	Private _isBlocked As Boolean
+
+	''' <summary>The key of the head (its primary key).</summary>
+	Public ReadOnly Property ID() As Integer
+		Get
+			Return PrimaryKey
+		End Get
+	End Property
+
+	Private Function GetLedgerID() As Integer
+		Return _ledgerID
+	End Function
+
+	Private Function GetRemoteID() As String
+		Return _remoteID
+	End Function
+
+	Private Function GetAlterID() As Integer
+		Return _alterID
+	End Function
+
+	Private Sub SetAlterId(ByVal value As Integer)
+		_alterID = value
+	End Sub
+
+	Private Function GetName() As String
+		Return _name
+	End Function
+
+	Private Sub SetName(ByVal value As String)
+		_name = value
+		MarkAsDirty()
+	End Sub
+
+	Private Function GetAbbreviation() As String
+		Return _abbreviation
+	End Function
+
+	Private Sub SetAbbreviation(ByVal value As String)
+		_abbreviation = value
+		MarkAsDirty()
+	End Sub
+
+	Private Function GetIsBlocked() As Boolean
+		Return _isBlocked
+	End Function
+
+	Private Sub SetIsBlocked(ByVal value As Boolean)
+		_isBlocked = value
+		MarkAsDirty()
+	End Sub
+
+	''' <summary>Guess: a head is system defined when its ledger is one of the program's own
+	''' (created by no user, ledger ID below 1).</summary>
+	Private Function GetIsSystemDefined() As Boolean
+		Return _ledgerID < 0
+	End Function
+
+	''' <summary>Guess: a payment head keeps no sub-entities (formula, slabs) loaded here, so
+	''' there is nothing to release.</summary>
+	Private Sub ResetSubEntities()
+	End Sub
+#End Region
+
 #Region " IPaymentHead Interface "
 	Public ReadOnly Property LedgerID() As Integer Implements IPaymentHead.LedgerID
 		Get
@@ -307,6 +377,13 @@ Public Class PaymentHeadsView
 
 		Return viewQuery
 	End Function
+
+	''' <summary>Saves every payment head the view holds.</summary>
+	Public Sub Save() Implements IPaymentHeadView.Save
+		For i As Integer = 0 To Count - 1
+			CType(GetEntity(i), IBaseMasterEntity).Save()
+		Next
+	End Sub
 
 	Public Function GetXML() As String Implements IPaymentHeadView.GetXML
 		Return CType(Me, IPaymentHead).GetXML()

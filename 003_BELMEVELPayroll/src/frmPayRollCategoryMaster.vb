@@ -21,6 +21,53 @@ Partial Friend Class frmPayRollCategoryMaster
     Dim category As IPayRollCategory
     Private view As IPayRollCategoryView
 
+#Region "Form state"
+    ''' <summary>Whether the form adds a new record or edits the one shown.</summary>
+    Public Property Status As FormStatus
+    ''' <summary>Label of the record numbering (set by the designer).</summary>
+    Public Property SetLabel As String
+    ''' <summary>How records are numbered (set by the designer).</summary>
+    Public Property SetType As SetNumberType
+    ''' <summary>The category (cmbUnderView text) CancelEntry selects again.</summary>
+    Private currentCategory As String
+    ''' <summary>True while the form holds edits not yet saved.</summary>
+    Private isDataDirty As Boolean
+
+    Private Sub SetDirtyFlag(ByVal dirty As Boolean)
+        isDataDirty = dirty
+    End Sub
+
+    ''' <summary>Empties the form's text boxes.</summary>
+    Private Sub ClearControls()
+        ResetTextBox(Me)
+    End Sub
+
+    ''' <summary>The record can be saved only with a name.</summary>
+    Private Function ValidateData() As Boolean
+        Return TxtName.Text.Trim() <> ""
+    End Function
+
+    ''' <summary>The New command: a blank record.</summary>
+    Private Sub newToolStripButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        CreateNew()
+    End Sub
+
+    ''' <summary>Guess: the filter list of the chosen category; this form shows no filter
+    ''' grid, so there is nothing to fill.</summary>
+    Private Sub fillGridFilterDropDown(ByVal categoryID As Object)
+    End Sub
+
+    ''' <summary>Guess: shows the controls the company's payroll features allow; this
+    ''' form's controls depend on no feature.</summary>
+    Private Sub VisibleSettings()
+    End Sub
+
+    ''' <summary>Applies changed company features to the form.</summary>
+    Private Sub ModifySettings()
+        VisibleSettings()
+    End Sub
+#End Region
+
 #Region "IWindowID"
     Public Function GetWindowID() As String Implements IWindowID.GetWindowID
     End Function
@@ -127,7 +174,7 @@ Partial Friend Class frmPayRollCategoryMaster
 #Region "IMultiUserSecurity"
 
     Public Function GetMultiUserSecurityID() As MultiUserSecurity Implements IMultiUserSecurity.GetMultiUserSecurityID
-        Return CoreObjects.Enums.Security.TypeMaster
+        Return MultiUserSecurity.Payroll_Category
     End Function
 #End Region
 
