@@ -192,6 +192,42 @@ Public MustInherit Class BaseEntity
 
 #Region " Methods "
 
+    ''' <summary>True once Delete has flagged the entity for deletion in the next data sync.</summary>
+    Protected mbSynchActionDelete As Boolean
+
+    ''' <summary>The document the entity's XML elements are made in.</summary>
+    Protected m_oXMLDoc As New System.Xml.XmlDocument()
+
+    ''' <summary>Writes the attributes every entity shares (GUID, ID, Name) onto element.</summary>
+    Protected Sub AppendBaseAttributes(ByVal element As System.Xml.XmlElement)
+        element.SetAttribute("GUID", GUID)
+        element.SetAttribute("ID", CStr(PrimaryKey))
+        element.SetAttribute("Name", Name)
+    End Sub
+
+    ''' <summary>The entity's shared fields as one XML element named tag.</summary>
+    Protected Function GetXMLWithCustomFields(ByVal tag As String) As String
+        Dim element As System.Xml.XmlElement = m_oXMLDoc.CreateElement(tag)
+        AppendBaseAttributes(element)
+        Return element.OuterXml
+    End Function
+
+    ''' <summary>A copy of this entity with the same values.</summary>
+    Protected Function Clone() As Object
+        Return Me.MemberwiseClone()
+    End Function
+
+    ''' <summary>Fills the entity from row: each column sets the writable property of the same
+    ''' name; empty (DBNull) values are skipped.</summary>
+    Protected Sub FillFromDataRow(ByVal row As DataRow)
+        For Each column As DataColumn In row.Table.Columns
+            Dim prop As System.Reflection.PropertyInfo = Me.GetType().GetProperty(column.ColumnName, System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.IgnoreCase)
+            If prop IsNot Nothing AndAlso prop.CanWrite AndAlso prop.GetIndexParameters().Length = 0 AndAlso Not IsDBNull(row(column)) Then
+                prop.SetValue(Me, CTypeDynamic(row(column), prop.PropertyType), Nothing)
+            End If
+        Next
+    End Sub
+
     Public Function RegExValidator(ByVal value As String, ByVal expression As String) As Boolean
 
     End Function

@@ -92,6 +92,16 @@ Public MustInherit Class BaseMasterEntity
         End Get
     End Property
 
+    ''' <summary>The master's name, kept in the entity's Name.</summary>
+    Protected Property MasterName() As String
+        Get
+            Return MyBase.Name
+        End Get
+        Set(ByVal value As String)
+            MyBase.Name = value
+        End Set
+    End Property
+
     ''' <summary>True once Dispose has run.</summary>
     Protected ReadOnly Property IsDisposed() As Boolean
         Get

@@ -53,6 +53,11 @@ Public Class EmployeeClassDetails
 
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
     End Sub
+    ''' <summary>Fills the entity from one row of its table.</summary>
+    Public Sub LoadDataRow(ByVal row As DataRow) Implements IEmployeeClassDetails.LoadDataRow
+        FillFromDataRow(row)
+    End Sub
+
     ''' <summary>
     ''' Always Nothing, because GetView below returns Nothing.
     ''' </summary>

@@ -32,6 +32,11 @@ Public Class EmployeeClassList
 
 #Region " IEmployeeClassList Interface "
 
+    ''' <summary>Fills the entity from one row of its table.</summary>
+    Public Sub LoadDataRow(ByVal row As DataRow) Implements IEmployeeClassList.LoadDataRow
+        FillFromDataRow(row)
+    End Sub
+
     Public ReadOnly Property View() As IEmployeeClassListView Implements IEmployeeClassList.View
         Get
             Return Me.GetView
@@ -150,6 +155,10 @@ Public Class EmployeeClassListView
 
 #Region " Entity Related "
 
+    ''' <summary>A new class list row owned by this view.</summary>
+    Public Function CreateNew() As IEmployeeClassList Implements IEmployeeClassListView.CreateNew
+        Return New EmployeeClassList(Me)
+    End Function
 
     Public Overrides Function GetByPrimaryKey(ByVal id As Integer) As IBaseEntity
         Dim ds As DataSet, sSQL As String

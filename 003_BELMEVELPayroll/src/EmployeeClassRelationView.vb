@@ -37,6 +37,24 @@ Public Class EmployeeClassRelationView
     End Property
 #Region "Public Methods"
 
+    ''' <summary>The employee view of the employee that owns these relations (Nothing without one).</summary>
+    Public ReadOnly Property OwnerView() As IEmployeeView Implements IEmployeeClassRelationView.OwnerView
+        Get
+            Dim owner As Employee = TryCast(m_OwnerEntity, Employee)
+            If owner Is Nothing Then Return Nothing
+            Return owner.View
+        End Get
+    End Property
+
+    ''' <summary>The XML of every relation in the view, one after another.</summary>
+    Public Function GetXML() As String Implements IEmployeeClassRelationView.GetXML
+        Dim xml As String = ""
+        For i As Integer = 0 To Count - 1
+            xml &= CType(GetEntity(i), EmployeeClassRelation).GetXML()
+        Next
+        Return xml
+    End Function
+
     ''' <summary>
     ''' Returns Nothing when no row has the given id.
     ''' </summary>

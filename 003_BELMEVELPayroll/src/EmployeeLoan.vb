@@ -47,6 +47,11 @@ Public Class EmployeeLoan
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
     End Sub
 
+    ''' <summary>Fills the entity from one row of its table.</summary>
+    Public Sub LoadDataRow(ByVal row As DataRow) Implements IEmployeeLoan.LoadDataRow
+        FillFromDataRow(row)
+    End Sub
+
     Public ReadOnly Property View() As IEmployeeLoanView Implements IEmployeeLoan.View
         Get
             Return Me.GetView

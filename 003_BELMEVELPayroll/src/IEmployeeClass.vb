@@ -26,4 +26,6 @@ Public Interface IEmployeeClass
 
 #End Region
 
+    ''' <summary>Fills the entity from one row of its table.</summary>
+    Sub LoadDataRow(ByVal row As DataRow)
 End Interface

@@ -47,4 +47,6 @@ Public Interface IEmployeeClassDetails
 
 #End Region
 
+    ''' <summary>Fills the entity from one row of its table.</summary>
+    Sub LoadDataRow(ByVal row As DataRow)
 End Interface

@@ -16,4 +16,6 @@ Public Interface IEmployeeClassList
 
 #End Region
 
+    ''' <summary>Fills the entity from one row of its table.</summary>
+    Sub LoadDataRow(ByVal row As DataRow)
 End Interface

@@ -31,6 +31,8 @@ Public Interface IEmployeeLoan
     ReadOnly Property View() As IEmployeeLoanView
 #End Region
 
+    ''' <summary>Fills the entity from one row of its table.</summary>
+    Sub LoadDataRow(ByVal row As DataRow)
 End Interface
 
 #End Region
