@@ -19,6 +19,7 @@ Friend Class AttendanceExtraInfo
     Public Present As Decimal
     Public Absent As Decimal
     Public TotalSlipHrs As Decimal
+    Public WorkHours As Decimal
 
     Public Details As Boolean
     Public LateMark As Boolean

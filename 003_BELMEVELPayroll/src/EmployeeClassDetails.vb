@@ -220,6 +220,14 @@ Public Class EmployeeClassDetails
         End Set
     End Property
 
+    ''' <summary>The ID of the employee class these details belong to (0 without one).</summary>
+    Public ReadOnly Property CompanyClassID() As Integer Implements IEmployeeClassDetails.CompanyClassID
+        Get
+            If m_oEmployeeClass Is Nothing Then Return 0
+            Return m_oEmployeeClass.PrimaryKey
+        End Get
+    End Property
+
     Public Property EmployeeClass() As IEmployeeClass Implements IEmployeeClassDetails.EmployeeClass
         Get
             Return Me.m_oEmployeeClass

@@ -49,4 +49,6 @@ Public Interface IEmployeeClassDetails
 
     ''' <summary>Fills the entity from one row of its table.</summary>
     Sub LoadDataRow(ByVal row As DataRow)
+    ''' <summary>The ID of the employee class these details belong to (0 without one).</summary>
+    ReadOnly Property CompanyClassID() As Integer
 End Interface

@@ -45,7 +45,7 @@ Public Class Attendance
                                  "D.OutTime As 'EndTime', " & _
                                  "DATEDIFF(second,convert(datetime,d.intime,108),convert(datetime,d.outtime,108))-3600 AS Diff " & _
                                  "FROM D_ATTENDANCE_DAILY A INNER JOIN D_ATTENDANCE_DETAILS D ON A.ID = D.D_Attendance_DailyID  WHERE D.ParentID = " & _
-                                  mDailyAttendanceDataset.MainTable.AttendanceIdMainColumn.ColumnName.ToString
+                                  mDailyAttendanceDataset.PayRoll_DailyAttendanceTable.IDColumn.ColumnName.ToString
 
         Return strSQL
 
@@ -79,7 +79,7 @@ Public Class Attendance
                         "E ON L.EMP_ID = E.ID " & _
                         "INNER JOIN MD_DEPARTMENT ON E.DEPARTMENT_ID = MD_DEPARTMENT.ID " & _
                         "LEFT JOIN MD_LEAVE ON L.LEAVE_ID = MD_LEAVE.ID " & _
-                        "WHERE L.Dated = " & mDailyAttendanceDataset.DailyAttendanceTable.DatedColumn.ColumnName.ToString
+                        "WHERE L.Dated = " & mDailyAttendanceDataset.PayRoll_DailyAttendanceTable.CurrentDateColumn.ColumnName.ToString
 
         Return strSQL
     End Function
@@ -95,13 +95,13 @@ Public Class Attendance
     Public Sub FillAttendanceDetailsData()
         Dim da As SqlClient.SqlDataAdapter
         da = TBF.GetDataAdapter(Me.GetDailyAttendanceDetails.ToString)
-        da.Fill(Me.mDailyAttendanceDataset.DailyAttendanceDetailsTable)
+        da.Fill(Me.mDailyAttendanceDataset.PayRoll_DailyAttendanceDetailsTable)
     End Sub
 
     Public Sub FillDailyAttendance()
         Dim da As SqlClient.SqlDataAdapter
         da = TBF.GetDataAdapter(Me.GetDailyAttendance.ToString)
-        da.Fill(Me.mDailyAttendanceDataset.DailyAttendanceTable)
+        da.Fill(Me.mDailyAttendanceDataset.PayRoll_DailyAttendanceTable)
     End Sub
 
     ''' <summary>

@@ -111,7 +111,7 @@ Public Class frmPayrollFeatures
                 AddText(CStr(chkPF.Checked)) & _
                 AddText(CStr(dtStartTime.Value.ToShortTimeString)) & _
                 AddText(CStr(cmdTimeFormat.SelectedItem)) & _
-                AddText(CurrentUser) & AddDateTime() & ")"
+                AddText(UtilityLibrary.Utility.CurrentUser) & AddDateTime() & ")"
 
             cmd.ExecuteNonQuery()
 
@@ -162,7 +162,7 @@ Public Class frmPayrollFeatures
                 " fldDoPF = " & AddText(CStr(chkPF.Checked)) & _
                 " fldTimeStart = " & AddText(CStr(dtStartTime.Value.ToShortTimeString)) & _
                 " fldTimeFormat = " & AddText(CStr(cmdTimeFormat.SelectedItem)) & _
-                " fldModifiedBy = " & AddText(CurrentUser) & _
+                " fldModifiedBy = " & AddText(UtilityLibrary.Utility.CurrentUser) & _
                 " fldModifiedDate = " & AddDateTime()
 
             cmd.ExecuteNonQuery()
