@@ -326,7 +326,7 @@ Imports DevExpress.LookAndFeel
         Catch ex As Exception
             ' Any error, including a failed save, goes to the exception manager and does not reach
             ' the caller.
-            BELMEVEL.Exceptions.ExceptionManager.ProcessException(ex, True)
+            BELMEVEL.HandleException(ex)
         End Try
     End Sub
 
@@ -346,7 +346,7 @@ Imports DevExpress.LookAndFeel
                 frm = Me.ActiveMdiChild
             End If
             Dim p As New GridExtensions.GridKeyEventArgs(grd, e)
-            frm.ProcessDialogKey(e.KeyCode)
+            GetType(Form).GetMethod("ProcessDialogKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, New Object() {e.KeyCode})
 
         End If
     End Sub
