@@ -1,0 +1,25 @@
+Imports System.Data.SqlClient
+
+''' <summary>
+''' The query helpers the employee list screen runs its SQL with, over the company database
+''' connection.
+''' </summary>
+Public Module MySQL
+    ''' <summary>The first column of the first row of sql's result (Nothing without rows). Guess:
+    ''' the last argument asked for a connection kept open; each call opens its own.</summary>
+    Public Function Execute_Scalar(ByVal sql As String, ByVal connectionString As String, ByVal keepOpen As Boolean) As Object
+        Using cn As New SqlConnection(connectionString), cmd As New SqlCommand(sql, cn)
+            cn.Open()
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>The rows of sql's result.</summary>
+    Public Function GetDataTable(ByVal sql As String) As DataTable
+        Dim table As New DataTable()
+        Using da As New SqlDataAdapter(sql, BELMEVEL.Constants.strConn)
+            da.Fill(table)
+        End Using
+        Return table
+    End Function
+End Module
