@@ -7,4 +7,10 @@ Public Interface IReport
 
     Function GetReport() As DataSet
 
+    ''' <summary>Gives the window showing the report the report's options (IReportOptions).</summary>
+    ReadOnly Property Context() As IServiceProvider
+
+    ''' <summary>What the report window's grid shows: the report's data.</summary>
+    ReadOnly Property DataSource() As Object
+
 End Interface

@@ -25,4 +25,11 @@
         End Set
     End Property
 
+
+    Public Property ReportCaption() As String Implements IReportOptions.ReportCaption
+
+    Public Sub SetDisplayFormat(ByVal column As DevExpress.XtraGrid.Columns.GridColumn, ByVal format As String, ByVal currencySymbol As String) Implements IReportOptions.SetDisplayFormat
+        column.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        column.DisplayFormat.FormatString = format
+    End Sub
 End Class

@@ -10,6 +10,18 @@ Public Class VisaExpiryReport
     ''' type throws InvalidCastException when it is set.
     ''' </summary>
     Private mDisplayOptions As IParamExpatReports
+    Public ReadOnly Property Context() As IServiceProvider Implements IReport.Context
+        Get
+            Return New ReportContext(Options)
+        End Get
+    End Property
+
+    Public ReadOnly Property DataSource() As Object Implements IReport.DataSource
+        Get
+            Return GetReport()
+        End Get
+    End Property
+
     ''' <summary>
     ''' Options must be set first; otherwise Nothing is passed to VisaExpiryReport.
     ''' </summary>

@@ -19,6 +19,18 @@ Friend Class rptEmployeeClassDetails
         End Set
     End Property
 
+    Public ReadOnly Property Context() As IServiceProvider Implements IReport.Context
+        Get
+            Return New ReportContext(Options)
+        End Get
+    End Property
+
+    Public ReadOnly Property DataSource() As Object Implements IReport.DataSource
+        Get
+            Return GetReport()
+        End Get
+    End Property
+
     Public Function GetReport() As System.Data.DataSet Implements IReport.GetReport
     End Function
 

@@ -43,6 +43,7 @@ namespace DevExpress.XtraGrid.Columns
         public AppearanceObject AppearanceHeader { get; } = new AppearanceObject();
         public RepositoryItem ColumnEdit { get; set; }
         public object Tag { get; set; }
+        public UnboundColumnType UnboundType { get; set; }
 
         public Type ColumnType { get { return View == null ? typeof(object) : View.GetColumnType(fieldName); } }
 
