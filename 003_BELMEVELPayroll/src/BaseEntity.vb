@@ -192,6 +192,9 @@ Public MustInherit Class BaseEntity
 
 #Region " Methods "
 
+    ''' <summary>The payroll settings the entities read (ledgers, payroll details, classes).</summary>
+    Protected ReadOnly m_ApplicationConfig As New PayrollApplicationConfig()
+
     ''' <summary>True once Delete has flagged the entity for deletion in the next data sync.</summary>
     Protected mbSynchActionDelete As Boolean
 

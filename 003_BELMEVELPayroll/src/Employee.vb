@@ -33,6 +33,8 @@ Partial Public Class Employee
     Private m_colClassRelation As IEmployeeClassRelationView
     Private m_view As IEmployeeView
     Private m_LedgerID As Integer
+    ''' <summary>The employee's ledger once it is loaded; SaveAs copies it under the new name.</summary>
+    Private m_LedgerItem As ILedger
     Private m_strRemoteID As String
     Private m_AlterID As Integer
     Private m_strAccountNo As String
@@ -709,10 +711,10 @@ Partial Public Class Employee
 
         If m_LedgerID = 0 Then
 
-            Dim ledgerView As LedgerView = m_ApplicationConfig.LedgerViewForSundryDebitor
-            Dim Ledger As ILedger = New Ledger(ledgerView)
-            iempLedgerID = Ledger.CreateLedgerRow.ID
-            Ledger.Save(iempLedgerID)
+            Dim ledgerView As Masters.LedgerView = m_ApplicationConfig.LedgerViewForSundryDebitor
+            Dim Ledger As ILedger = New Masters.Ledger(ledgerView)
+            iempLedgerID = ledgerView.CreateLedger.ID
+            Ledger.Save()
             ' The ID kept is the one the ledger reports after Save, not the one read from the
             ' new row before saving.
             iempLedgerID = Ledger.ID
@@ -733,7 +735,7 @@ Partial Public Class Employee
         MyBase.Save()
 
         ' Runs on every save, not only when a ledger was just created.
-        Utility.UpdateSundryDebitorList()
+        UtilityLibrary.Utility.UpdateSundryDebitorList()
 
         Return True
     End Function

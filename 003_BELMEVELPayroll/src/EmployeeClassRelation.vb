@@ -116,7 +116,7 @@ Partial Public Class EmployeeClassRelation
 
             Dim iPayGradeID As Integer
 
-            Dim Employee As IEmployeeView = m_view.OwnerView
+            Dim Employee As IEmployee = m_view.OwnerView
 
             Dim PayrollDetailsView As PayrollDetailView = m_applicationConfig.GetPayrollDetailsByEmployee(Employee.ID)
 

@@ -37,12 +37,10 @@ Public Class EmployeeClassRelationView
     End Property
 #Region "Public Methods"
 
-    ''' <summary>The employee view of the employee that owns these relations (Nothing without one).</summary>
-    Public ReadOnly Property OwnerView() As IEmployeeView Implements IEmployeeClassRelationView.OwnerView
+    ''' <summary>The employee that owns these relations (Nothing without one).</summary>
+    Public ReadOnly Property OwnerView() As IEmployee Implements IEmployeeClassRelationView.OwnerView
         Get
-            Dim owner As Employee = TryCast(m_OwnerEntity, Employee)
-            If owner Is Nothing Then Return Nothing
-            Return owner.View
+            Return TryCast(m_OwnerEntity, IEmployee)
         End Get
     End Property
 

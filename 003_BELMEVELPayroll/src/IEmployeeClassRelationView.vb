@@ -3,8 +3,8 @@
 ''' </summary>
 Public Interface IEmployeeClassRelationView
     Inherits IBaseChildView
-    ''' <summary>The employee view of the employee that owns these relations.</summary>
-    ReadOnly Property OwnerView() As IEmployeeView
+    ''' <summary>The employee that owns these relations.</summary>
+    ReadOnly Property OwnerView() As IEmployee
     ''' <summary>The relations as XML (inside the employee's XML).</summary>
     Function GetXML() As String
 End Interface

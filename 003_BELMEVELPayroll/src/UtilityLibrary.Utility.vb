@@ -53,6 +53,11 @@ Namespace Global.UtilityLibrary
             Return "'" & Date.Now.ToString("yyyy-MM-dd HH:mm:ss") & "'"
         End Function
 
+        ''' <summary>Guess: refreshes the sundry debtor list after an employee's ledger is made; the
+        ''' ledger screens read the Ledger table each time, so nothing is kept to refresh.</summary>
+        Public Sub UpdateSundryDebitorList()
+        End Sub
+
         ''' <summary>The name of the user logged in.</summary>
         Public ReadOnly Property CurrentUser() As String
             Get
