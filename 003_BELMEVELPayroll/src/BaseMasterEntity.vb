@@ -81,6 +81,8 @@ Public MustInherit Class BaseMasterEntity
 #Region " Variables "
 
     Private m_View As BaseView
+    ''' <summary>Where the entity writes what it saves.</summary>
+    Protected ReadOnly M_DbDataStore As New PayrollDataStore()
     Private m_IsDisposed As Boolean
 
 #End Region

@@ -14,6 +14,8 @@ Public Interface IPaymentHeadView
     Function GetXML() As String
     ''' <summary>Saves the payment heads held in the view to the database.</summary>
     Sub Save()
+    ''' <summary>The connection the view reads and writes through.</summary>
+    ReadOnly Property Connection() As PayrollConnection
 
 #End Region
 

@@ -378,6 +378,13 @@ Public Class PaymentHeadsView
 		Return viewQuery
 	End Function
 
+	Private ReadOnly m_Connection As New PayrollConnection()
+	Public ReadOnly Property Connection() As PayrollConnection Implements IPaymentHeadView.Connection
+		Get
+			Return m_Connection
+		End Get
+	End Property
+
 	''' <summary>Saves every payment head the view holds.</summary>
 	Public Sub Save() Implements IPaymentHeadView.Save
 		For i As Integer = 0 To Count - 1

@@ -17,6 +17,11 @@ Public Class BELMEVELConnection
         End Get
     End Property
 
+    ''' <summary>The ID of the user logged in.</summary>
+    Public Shared Function GetUserId() As Integer
+        Return gUser.UserID
+    End Function
+
     ''' <summary>The rows of a query on the open company's database.</summary>
     Public Shared Function SQLExecuteDataTable(ByVal sql As String) As DataTable
         Return New DBMisc().GetDataTableSQL(sql)
