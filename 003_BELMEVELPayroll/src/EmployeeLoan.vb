@@ -17,6 +17,8 @@ Public Class EmployeeLoan
     Private m_dSanctionDate As Date
     Private m_dTotalAmount As Decimal
     Private mAlterID As Integer
+    Private m_iEmployeeID As Integer
+    Private m_iLoanID As Integer
 #End Region
 #Region " Enums "
 
@@ -214,6 +216,50 @@ Public Class EmployeeLoan
 
     Private Sub UpdateLoanRepaymentData()
     End Sub
+
+#End Region
+
+#Region " Employee loan screen "
+
+    Public Property AcNmPkEmp() As Integer Implements IEmployeeLoan.AcNmPkEmp
+        Get
+            Return m_iEmployeeID
+        End Get
+        Set(ByVal value As Integer)
+            AssignPropertyValue(m_iEmployeeID, value)
+        End Set
+    End Property
+
+    Public Property AcTypePkLoan() As Integer Implements IEmployeeLoan.AcTypePkLoan
+        Get
+            Return m_iLoanID
+        End Get
+        Set(ByVal value As Integer)
+            AssignPropertyValue(m_iLoanID, value)
+        End Set
+    End Property
+
+    Public ReadOnly Property AcNameEmp() As AcName Implements IEmployeeLoan.AcNameEmp
+        Get
+            Return New AcName(If(m_oEmployee Is Nothing, "", m_oEmployee.Name), m_iEmployeeID)
+        End Get
+    End Property
+
+    Public ReadOnly Property AcTypeLoan() As AcName Implements IEmployeeLoan.AcTypeLoan
+        Get
+            Return New AcName(If(m_oLoan Is Nothing, "", m_oLoan.LoanName), m_iLoanID)
+        End Get
+    End Property
+
+    Private Function SaveLoan() As Boolean Implements IEmployeeLoan.Save
+        Me.Save()
+        Return True
+    End Function
+
+    Private Function DeleteLoan() As Boolean Implements IEmployeeLoan.Delete
+        Me.Delete()
+        Return True
+    End Function
 
 #End Region
 

@@ -20,6 +20,25 @@ Public Class EmployeeView
     Public Function CreateEmployee() As IEmployee Implements IEmployeeView.CreateEmployee
     End Function
 
+    Public Function FillEmployeeCom() As DataTable Implements IEmployeeView.FillEmployeeCom
+        Return ReadEmployees("SELECT EmpID, FullName FROM EmployeeMaster WHERE CompID = @comp ORDER BY FullName", "")
+    End Function
+
+    Public Function FillEmployee_All(Optional ByVal name As String = "") As DataTable Implements IEmployeeView.FillEmployee_All
+        Return ReadEmployees("SELECT EmpID, FullName FROM EmployeeMaster WHERE FullName LIKE @name ORDER BY FullName", name)
+    End Function
+
+    Private Function ReadEmployees(ByVal sql As String, ByVal name As String) As DataTable
+        Dim table As New DataTable
+        Using cn As New System.Data.SqlClient.SqlConnection(BELMEVEL.SqlClientConnectionString(BELMEVEL.GetDatabase())),
+              da As New System.Data.SqlClient.SqlDataAdapter(sql, cn)
+            da.SelectCommand.Parameters.AddWithValue("@comp", UserLoginInfo.CurrentUser.CompanyID)
+            da.SelectCommand.Parameters.AddWithValue("@name", name & "%")
+            da.Fill(table)
+        End Using
+        Return table
+    End Function
+
     Public Overrides Function GetByPrimaryKey(ByVal id As Integer) As IBaseEntity
     End Function
 

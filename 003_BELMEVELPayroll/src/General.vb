@@ -28,6 +28,12 @@ Public Module General
         MessageBox.Show(message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
 
+    ''' <summary>Fills an "under" type box with its two choices: under a group, or a member.</summary>
+    Friend Sub FillNodesNew(ByVal combo As TreeComboBox)
+        combo.Nodes.Add("Group").Tag = TPId.IDGroup
+        combo.Nodes.Add("Member").Tag = TPId.IDMember
+    End Sub
+
     ''' <summary>Empties the text boxes inside container, also in its inner panels.</summary>
     Friend Sub ResetTextBox(ByVal container As Control)
         For Each c As Control In container.Controls

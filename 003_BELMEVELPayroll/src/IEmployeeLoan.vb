@@ -29,6 +29,16 @@ Public Interface IEmployeeLoan
     ReadOnly Property LoanPaid() As Boolean
     ReadOnly Property RemoteID() As String
     ReadOnly Property View() As IEmployeeLoanView
+
+    ''' <summary>The employee and loan type by key, and their names and keys, as the employee loan screen chooses and shows them.</summary>
+    Property AcNmPkEmp() As Integer
+    Property AcTypePkLoan() As Integer
+    ReadOnly Property AcNameEmp() As AcName
+    ReadOnly Property AcTypeLoan() As AcName
+    ''' <summary>Saves the loan; True when it was saved.</summary>
+    Shadows Function Save() As Boolean
+    ''' <summary>Deletes the loan; True when it was deleted.</summary>
+    Shadows Function Delete() As Boolean
 #End Region
 
 End Interface

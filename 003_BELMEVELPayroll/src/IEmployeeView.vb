@@ -13,6 +13,11 @@ Public Interface IEmployeeView
 
     Function CreateEmployee() As IEmployee
 
+    ''' <summary>The employees (EmpID, FullName) of the company open now.</summary>
+    Function FillEmployeeCom() As DataTable
+    ''' <summary>All employees (EmpID, FullName), or those whose name starts with the text given.</summary>
+    Function FillEmployee_All(Optional ByVal name As String = "") As DataTable
+
 #End Region
 
 End Interface

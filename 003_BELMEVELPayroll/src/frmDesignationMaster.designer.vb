@@ -23,6 +23,11 @@ Partial Class frmDesignationMaster
         Me.TxtName = New Landevel.UI.XpTextBoxFilter2()
         Me.LblName = New System.Windows.Forms.Label()
         Me.PanelMain = New System.Windows.Forms.Panel()
+        Me.components = New System.ComponentModel.Container()
+        Me.CmbUnderType = New TreeComboBox()
+        Me.CmbUnderName = New System.Windows.Forms.ComboBox()
+        Me.PnlMainTwo = New System.Windows.Forms.Panel()
+        Me.errPayroll = New System.Windows.Forms.ErrorProvider(Me.components)
         Me.PanelMain.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -38,6 +43,27 @@ Partial Class frmDesignationMaster
         '
         Me.PanelMain.Controls.Add(Me.LblName)
         Me.PanelMain.Controls.Add(Me.TxtName)
+        Me.PanelMain.Controls.Add(Me.CmbUnderType)
+        Me.PanelMain.Controls.Add(Me.CmbUnderName)
+        Me.PanelMain.Controls.Add(Me.PnlMainTwo)
+        '
+        'CmbUnderType
+        '
+        Me.CmbUnderType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CmbUnderType.Name = "CmbUnderType"
+        '
+        'CmbUnderName
+        '
+        Me.CmbUnderName.Name = "CmbUnderName"
+        '
+        'PnlMainTwo
+        '
+        Me.PnlMainTwo.Dock = System.Windows.Forms.DockStyle.Left
+        Me.PnlMainTwo.Name = "PnlMainTwo"
+        '
+        'errPayroll
+        '
+        Me.errPayroll.ContainerControl = Me
         Me.PanelMain.Name = "PanelMain"
         '
         'frmDesignationMaster
@@ -51,4 +77,11 @@ Partial Class frmDesignationMaster
     Friend WithEvents TxtName As Landevel.UI.XpTextBoxFilter2
     Friend WithEvents LblName As System.Windows.Forms.Label
     Friend WithEvents PanelMain As System.Windows.Forms.Panel
+    ''' <summary>The "under" type (group or member), the designation it is placed under, the panel of the designation tree, and the error marks of the inputs.</summary>
+    Friend WithEvents CmbUnderType As TreeComboBox
+    Friend WithEvents CmbUnderName As System.Windows.Forms.ComboBox
+    Friend WithEvents PnlMainTwo As System.Windows.Forms.Panel
+    Friend WithEvents errPayroll As System.Windows.Forms.ErrorProvider
+    ''' <summary>The designation tree, made in PnlMainTwo when the screen loads.</summary>
+    Friend WithEvents TvwMain As Landevel.UI.XpTreeView
 End Class

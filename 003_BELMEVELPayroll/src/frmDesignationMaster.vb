@@ -11,7 +11,7 @@ Friend Class frmDesignationMaster
     Private view As IDesignationView
 
     Public Function GetWindowID() As String Implements BELMEVEL.IWindowID.GetWindowID
-        Return WindowID.Designation
+        Return Payroll.WindowID.Designation
     End Function
 
     Public Sub CancelEntry() Implements BELMEVEL.IDataEntry.CancelEntry
@@ -48,6 +48,24 @@ Friend Class frmDesignationMaster
 
     End Sub
 
+
+    ''' <summary>The business objects this screen works on.</summary>
+    Private ReadOnly Property GetBizFactory As PayrollBizFactory
+        Get
+            Return PayrollBizFactory.Instance
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Selects the tree node named by the key pk (under the node of underPk when given); no
+    ''' node selected when there is none.
+    ''' </summary>
+    Private Sub SetTreeViewIndex(ByVal pk As Integer, Optional ByVal underPk As Integer = 0)
+        Dim scope As TreeNodeCollection = Me.TvwMain.Nodes
+        If underPk <> 0 AndAlso scope.Find(CStr(underPk), True).Length > 0 Then scope = scope.Find(CStr(underPk), True)(0).Nodes
+        Dim found() As TreeNode = scope.Find(CStr(pk), True)
+        Me.TvwMain.SelectedNode = If(found.Length > 0, found(0), Nothing)
+    End Sub
     Private Sub FillCombo()
         Try
             Me.CmbUnderType.Nodes.Clear()
@@ -145,7 +163,7 @@ Friend Class frmDesignationMaster
     Private Sub EmptyFill()
         Dim objPrduct As IDesignation
         Try
-            Me.[RemoveHandler]()
+            Me.UnWireEvents()
             Me.SetFormId()
             Call FillCombo()
 
@@ -172,7 +190,7 @@ Friend Class frmDesignationMaster
 
             Me.cmbUnderView.Text = Me.TvwMain.SelectedNode.Text
             Me.CmbUnderName.Text = Me.cmbUnderView.Text
-            Me.SetupHandler()
+            Me.WireEvents()
         Catch ex As Exception
             UtilMod.ShowErrorMessage("Error in empty filling form.", ex)
         End Try

@@ -38,6 +38,11 @@ Partial Class frmEmpLoan
         Me.LblMaxCF = New System.Windows.Forms.Label()
         Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
         Me.PanelMain = New System.Windows.Forms.Panel()
+        Me.components = New System.ComponentModel.Container()
+        Me.CmbUnderType = New TreeComboBox()
+        Me.CmbUnderName = New System.Windows.Forms.ComboBox()
+        Me.TvwMain = New Landevel.UI.XpTreeView()
+        Me.errPayroll = New System.Windows.Forms.ErrorProvider(Me.components)
         Me.TableLayoutPanel1.SuspendLayout()
         Me.PanelMain.SuspendLayout()
         Me.SuspendLayout()
@@ -129,6 +134,28 @@ Partial Class frmEmpLoan
         'PanelMain
         '
         Me.PanelMain.Controls.Add(Me.TableLayoutPanel1)
+        Me.PanelMain.Controls.Add(Me.CmbUnderType)
+        Me.PanelMain.Controls.Add(Me.CmbUnderName)
+        Me.PanelMain.Controls.Add(Me.TvwMain)
+        '
+        'CmbUnderType
+        '
+        Me.CmbUnderType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CmbUnderType.Name = "CmbUnderType"
+        '
+        'CmbUnderName
+        '
+        Me.CmbUnderName.Name = "CmbUnderName"
+        '
+        'TvwMain
+        '
+        Me.TvwMain.Dock = System.Windows.Forms.DockStyle.Left
+        Me.TvwMain.HideSelection = False
+        Me.TvwMain.Name = "TvwMain"
+        '
+        'errPayroll
+        '
+        Me.errPayroll.ContainerControl = Me
         Me.PanelMain.Name = "PanelMain"
         '
         'frmEmpLoan
@@ -158,4 +185,9 @@ Partial Class frmEmpLoan
     Friend WithEvents LblMaxCF As System.Windows.Forms.Label
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents PanelMain As System.Windows.Forms.Panel
+    ''' <summary>The "under" type (group or member), the name it is placed under, the tree of loans, and the error marks of the inputs.</summary>
+    Friend WithEvents CmbUnderType As TreeComboBox
+    Friend WithEvents CmbUnderName As System.Windows.Forms.ComboBox
+    Friend WithEvents TvwMain As Landevel.UI.XpTreeView
+    Friend WithEvents errPayroll As System.Windows.Forms.ErrorProvider
 End Class

@@ -11,7 +11,7 @@ Friend Class frmEmpLoan
     Private view As IEmployeeLoanView
 
     Public Function GetWindowID() As String Implements BELMEVEL.IWindowID.GetWindowID
-        Return WindowID.EmplyeeLoan
+        Return Payroll.WindowID.EmplyeeLoan
     End Function
 
     Public Sub CancelEntry() Implements BELMEVEL.IDataEntry.CancelEntry
@@ -55,6 +55,24 @@ Friend Class frmEmpLoan
     End Sub
 
 
+
+    ''' <summary>The business objects this screen works on.</summary>
+    Private ReadOnly Property GetBizFactory As PayrollBizFactory
+        Get
+            Return PayrollBizFactory.Instance
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Selects the tree node named by the key pk (under the node of underPk when given); no
+    ''' node selected when there is none.
+    ''' </summary>
+    Private Sub SetTreeViewIndex(ByVal pk As Integer, Optional ByVal underPk As Integer = 0)
+        Dim scope As TreeNodeCollection = Me.TvwMain.Nodes
+        If underPk <> 0 AndAlso scope.Find(CStr(underPk), True).Length > 0 Then scope = scope.Find(CStr(underPk), True)(0).Nodes
+        Dim found() As TreeNode = scope.Find(CStr(pk), True)
+        Me.TvwMain.SelectedNode = If(found.Length > 0, found(0), Nothing)
+    End Sub
     Private Sub FillCombo()
         Try
             Me.CmbUnderType.Nodes.Clear()
@@ -86,12 +104,12 @@ Friend Class frmEmpLoan
 
             empLoan.AcNmPkEmp = Me.CmbEmp.Value
             empLoan.AcTypePkLoan = Me.CmbLoan.Value
-            empLoan.LoanAmt = Me.TxtLoanAmt.Text
-            empLoan.InstNo = Me.TxtInstallNo.Text
-            empLoan.IntRate = Me.TxtIntRate.Text
-            empLoan.ApplyDate = Me.dtApplyDate.Value
+            empLoan.LoanAmount = Me.TxtLoanAmt.Text
+            empLoan.NoOfInstallment = Me.TxtInstallNo.Text
+            empLoan.InterestRate = Me.TxtIntRate.Text
+            empLoan.ApplicationDate = Me.dtApplyDate.Value
             empLoan.SanctionDate = Me.dtSanctionDate.Value
-            empLoan.MaxCFAmt = Me.TxtCFAmt.Text
+            empLoan.MaxCarryForwardAmount = Me.TxtCFAmt.Text
 
             ' The form is reset on failure as well as on success, so a rejected save clears what
             ' was typed.
@@ -115,11 +133,11 @@ Friend Class frmEmpLoan
         Try
             ' An unsaved loan has nothing to reload, so CancelEntry on a new entry only shows this
             ' message.
-            If Me.empLoan.Pk = -1 Then Throw New InputRequiredException("No Activity Setting Yet")
+            If Me.empLoan.PrimaryKey = -1 Then Throw New InputRequiredException("No Activity Setting Yet")
 
             ' Reloads from the store, so edits made since the last save are discarded before the
             ' controls are refilled.
-            empLoan.Retrieve()
+            empLoan.Reload()
 
             Me.CmbUnderType.Tag = Me.TvwMain.SelectedNode.Tag
 
@@ -131,12 +149,12 @@ Friend Class frmEmpLoan
             Me.cmbUnderView.Text = Me.CmbEmp.Text
             Me.CmbLoan.Text = Me.empLoan.AcTypeLoan.Name
             Me.CmbLoan.Value = Me.empLoan.AcTypeLoan.Pk
-            Me.TxtLoanAmt.Text = Me.empLoan.LoanAmt
-            Me.TxtInstallNo.Text = Me.empLoan.InstNo
-            Me.TxtIntRate.Text = Me.empLoan.IntRate
-            Me.dtApplyDate.Value = Me.empLoan.ApplyDate
+            Me.TxtLoanAmt.Text = Me.empLoan.LoanAmount
+            Me.TxtInstallNo.Text = Me.empLoan.NoOfInstallment
+            Me.TxtIntRate.Text = Me.empLoan.InterestRate
+            Me.dtApplyDate.Value = Me.empLoan.ApplicationDate
             Me.dtSanctionDate.Value = Me.empLoan.SanctionDate
-            Me.TxtCFAmt.Text = Me.empLoan.MaxCFAmt
+            Me.TxtCFAmt.Text = Me.empLoan.MaxCarryForwardAmount
 
         Catch exRequired As InputRequiredException
             Me.ShowErrorMessage(exRequired.Message)
@@ -150,12 +168,12 @@ Friend Class frmEmpLoan
         Try
             ' Handlers stay detached while the tree, under-view and combos are refilled, and are
             ' reattached before focus moves to the employee box.
-            Me.[RemoveHandler]()
+            Me.UnWireEvents()
             Me.SetFormId()
             Call FillCombo()
 
             newLoan = Me.GetBizFactory.GetEmployeeLoan(TPId.IDnone)
-            ' This must run before FillLoan below, which filters loan types by empLoan.Pk. For a
+            ' This must run before FillLoan below, which filters loan types by empLoan.PrimaryKey. For a
             ' new loan that is the Pk of the object from GetEmployeeLoan(TPId.IDnone).
             Me.empLoan = newLoan
 
@@ -175,7 +193,7 @@ Friend Class frmEmpLoan
             Me.cmbUnderView.Text = Me.TvwMain.SelectedNode.Text
             Me.FillLoan()
             Me.FillEmployees(True)
-            Me.SetupHandler()
+            Me.WireEvents()
             CmbEmp.Focus()
         Catch ex As Exception
             UtilMod.ShowErrorMessage("Error in empty filling data.", ex)
@@ -234,7 +252,7 @@ Friend Class frmEmpLoan
 
         Try
             obj = Me.GetBizFactory.GetTypeView
-            dtLoan = obj.FillLoanType(empLoan.Pk)
+            dtLoan = obj.FillLoanType(empLoan.PrimaryKey)
             Me.CmbLoan.Populate(dtLoan)
         Catch ex As Exception
             UtilMod.ShowErrorMessage("Error in populating loan.", ex)

@@ -498,6 +498,32 @@ Public Class MasterBaseNew
         mErrors.SetError(CType(ctl, Control), msg)
     End Sub
 
+
+    ''' <summary>Shows message to the user in a box captioned with the form's title; the user's answer.</summary>
+    Protected Function DisplayMessage(ByVal message As String, Optional ByVal buttons As MessageBoxButtons = MessageBoxButtons.OK, Optional ByVal icon As MessageBoxIcon = MessageBoxIcon.Information, Optional ByVal defaultButton As MessageBoxDefaultButton = MessageBoxDefaultButton.Button1) As DialogResult
+        Return MessageBox.Show(Me, message, Me.Text, buttons, icon, defaultButton)
+    End Function
+
+    ''' <summary>Shows an error message (a failed check) to the user.</summary>
+    Protected Sub ShowErrorMessage(ByVal message As String)
+        MessageBox.Show(Me, message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+    End Sub
+
+    ''' <summary>The resources (messages) of the form.</summary>
+    Protected Function GetResourceManager() As System.Resources.ResourceManager
+        Return New System.ComponentModel.ComponentResourceManager(Me.GetType())
+    End Function
+
+    ''' <summary>The resources (messages) of the form in the language given.</summary>
+    Protected Function GetResources(ByVal language As System.Globalization.CultureInfo) As System.Resources.ResourceSet
+        Return GetResourceManager().GetResourceSet(language, True, True)
+    End Function
+
+    ''' <summary>Takes the window ID of the form (IWindowID) as its WindowID.</summary>
+    Protected Sub SetFormId()
+        Dim w As IWindowID = TryCast(Me, IWindowID)
+        If w IsNot Nothing Then Me.WindowID = w.GetWindowID()
+    End Sub
     Protected Overridable Sub AfterMasterSave2(ByVal e As MasterSaveEventArgs)
 
     End Sub

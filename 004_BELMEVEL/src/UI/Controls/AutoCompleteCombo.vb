@@ -105,6 +105,13 @@ Public Class AutoCompleteCombo
     Public Property UpperCase As Boolean
     Public Property CaseSensitive As Boolean
     Public Property SelectedValueDefault As Object
+    ''' <summary>The key of the name chosen (the selected value as a whole number); none when nothing is chosen.</summary>
+    Public ReadOnly Property AcNmPk As Integer?
+        Get
+            If SelectedValue Is Nothing OrElse IsDBNull(SelectedValue) Then Return Nothing
+            Return CInt(SelectedValue)
+        End Get
+    End Property
     Public Property SaveLastValue As Boolean
     Public Property RestoreLastValue As Boolean
     Public Property AlwaysSaveLastValue As Boolean
