@@ -41,6 +41,8 @@ Public Interface IEmployeeLoan
     Shadows Function Delete() As Boolean
 #End Region
 
+    ''' <summary>Fills the entity from one row of its table.</summary>
+    Sub LoadDataRow(ByVal row As DataRow)
 End Interface
 
 #End Region
