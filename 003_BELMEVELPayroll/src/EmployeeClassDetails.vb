@@ -381,6 +381,49 @@ Public Class EmployeeClassDetailsView
         Return New EmployeeClassDetails(Me)
     End Function
 
+    ''' <summary>The class details of the employee loaded last (FillEmpClassInfoByEmployeeID).</summary>
+    Public ReadOnly Property Rows As New DataTable
+
+    Private Shared Function Open() As System.Data.SqlClient.SqlConnection
+        Dim cn As New System.Data.SqlClient.SqlConnection(BELMEVEL.SqlClientConnectionString(BELMEVEL.GetDatabase()))
+        cn.Open()
+        Return cn
+    End Function
+
+    Public Sub DeleteByEmployeeID(ByVal empID As Object) Implements IEmployeeClassDetailsView.DeleteByEmployeeID
+        Using cn = Open(), cmd As New System.Data.SqlClient.SqlCommand("DELETE FROM EmployeeClassDetails WHERE EmpID = @emp", cn)
+            cmd.Parameters.AddWithValue("@emp", empID)
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Rows 1 on of the grid: class (column 1, its ID in the Tag of column 0), apply-from date
+    ''' (2) and basic salary (3); empty rows are skipped. Guess: the table's columns.
+    ''' </summary>
+    Public Sub SaveData(ByVal grid As GridExtensions.GridFacade, ByVal empID As Integer) Implements IEmployeeClassDetailsView.SaveData
+        Using cn = Open()
+            For r As Integer = 1 To grid.RowCount
+                If grid(r, 1).Text = "" Then Continue For
+                Using cmd As New System.Data.SqlClient.SqlCommand("INSERT INTO EmployeeClassDetails (EmpID, EmployeeClassID, ApplyFrom, BasicRate) VALUES (@emp, @class, @from, @rate)", cn)
+                    cmd.Parameters.AddWithValue("@emp", empID)
+                    cmd.Parameters.AddWithValue("@class", If(grid(r, 0).Tag, DBNull.Value))
+                    cmd.Parameters.AddWithValue("@from", If(grid(r, 2).CellValue, DBNull.Value))
+                    cmd.Parameters.AddWithValue("@rate", If(grid(r, 3).CellValue, DBNull.Value))
+                    cmd.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+    End Sub
+
+    Public Sub FillEmpClassInfoByEmployeeID(ByVal empID As Object) Implements IEmployeeClassDetailsView.FillEmpClassInfoByEmployeeID
+        Rows.Clear()
+        Using cn = Open(), da As New System.Data.SqlClient.SqlDataAdapter("SELECT * FROM EmployeeClassDetails WHERE EmpID = @emp ORDER BY ApplyFrom", cn)
+            da.SelectCommand.Parameters.AddWithValue("@emp", If(empID, DBNull.Value))
+            da.Fill(Rows)
+        End Using
+    End Sub
+
     ''' <summary>
     ''' Returns the first matching row as an entity. Returns Nothing when there is no DataSet,
     ''' when the table count is not one, or when no row matches.

@@ -20,6 +20,65 @@ Public Class EmployeeView
     Public Function CreateEmployee() As IEmployee Implements IEmployeeView.CreateEmployee
     End Function
 
+    Private Shared Function Open() As System.Data.SqlClient.SqlConnection
+        Dim cn As New System.Data.SqlClient.SqlConnection(BELMEVEL.SqlClientConnectionString(BELMEVEL.GetDatabase()))
+        cn.Open()
+        Return cn
+    End Function
+
+    Public Function Exists(ByVal tableOrQuery As String, ByVal cond As SQLCondition) As Boolean Implements IEmployeeView.Exists
+        Using cn = Open(), cmd As New System.Data.SqlClient.SqlCommand("", cn)
+            Dim sql As String = If(tableOrQuery.StartsWith("$$$"), tableOrQuery.Substring(3), "SELECT * FROM " & tableOrQuery)
+            cmd.CommandText = sql & " WHERE " & cond.ToSql(cmd)
+            Using r = cmd.ExecuteReader()
+                Return r.Read()
+            End Using
+        End Using
+    End Function
+
+    Public Function Exists(ByVal name As String, ByVal empNo As Object, ByVal op As SQLOperator, Optional ByVal excludeID As Object = Nothing, Optional ByVal FirstFromCaption As String = "", Optional ByVal SecondFromCaption As String = "") As Boolean Implements IEmployeeView.Exists
+        Using cn = Open(), cmd As New System.Data.SqlClient.SqlCommand("", cn)
+            cmd.CommandText = "SELECT COUNT(*) FROM EmployeeMaster WHERE (FullName = @name " & If(op = SQLOperator.OR_Op, "OR", "AND") & " EmployeeID = @no)" &
+                If(excludeID Is Nothing, "", " AND EmpID <> @id")
+            cmd.Parameters.AddWithValue("@name", name)
+            cmd.Parameters.AddWithValue("@no", If(empNo, DBNull.Value))
+            If excludeID IsNot Nothing Then cmd.Parameters.AddWithValue("@id", excludeID)
+            Return CInt(cmd.ExecuteScalar()) > 0
+        End Using
+    End Function
+
+    Public Function Save(ByVal id As Integer) As Boolean Implements IEmployeeView.Save
+        Using cn = Open(), cmd As New System.Data.SqlClient.SqlCommand("SELECT COUNT(*) FROM EmployeeMaster WHERE EmpID = @id", cn)
+            cmd.Parameters.AddWithValue("@id", id)
+            Return CInt(cmd.ExecuteScalar()) > 0
+        End Using
+    End Function
+
+    Public Sub Delete(ByVal id As Integer) Implements IEmployeeView.Delete
+        Using cn = Open(), cmd As New System.Data.SqlClient.SqlCommand("DELETE FROM EmployeeMaster WHERE EmpID = @id", cn)
+            cmd.Parameters.AddWithValue("@id", id)
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Public Function GetID(ByVal value As String, ByVal field As Object) As Integer Implements IEmployeeView.GetID
+        Using cn = Open(), cmd As New System.Data.SqlClient.SqlCommand("SELECT EmpID FROM EmployeeMaster WHERE " & field.ToString() & " = @value", cn)
+            cmd.Parameters.AddWithValue("@value", value)
+            Dim id As Object = cmd.ExecuteScalar()
+            Return If(id Is Nothing OrElse IsDBNull(id), 0, CInt(id))
+        End Using
+    End Function
+
+    ''' <summary>Guess: the class details table EmployeeClassDetails (EmpID, EmployeeClassID, ApplyFrom, BasicRate).</summary>
+    Public Function SaveAsEmployee(ByVal empID As Integer, ByVal fromID As Object) As Boolean Implements IEmployeeView.SaveAsEmployee
+        Using cn = Open(), cmd As New System.Data.SqlClient.SqlCommand("INSERT INTO EmployeeClassDetails (EmpID, EmployeeClassID, ApplyFrom, BasicRate) SELECT @emp, EmployeeClassID, ApplyFrom, BasicRate FROM EmployeeClassDetails WHERE EmpID = @from", cn)
+            cmd.Parameters.AddWithValue("@emp", empID)
+            cmd.Parameters.AddWithValue("@from", fromID)
+            cmd.ExecuteNonQuery()
+            Return True
+        End Using
+    End Function
+
     Public Function FillEmployeeCom() As DataTable Implements IEmployeeView.FillEmployeeCom
         Return ReadEmployees("SELECT EmpID, FullName FROM EmployeeMaster WHERE CompID = @comp ORDER BY FullName", "")
     End Function

@@ -53,6 +53,8 @@ Public Module Enums
         Resigned
         Terminated
         Retired
+        ''' <summary>Guess: the employee has left the company (the employee master enables the left date for it).</summary>
+        Left
     End Enum
 
     ''' <summary>Whether a head's tax part is a fixed amount or a percentage.</summary>

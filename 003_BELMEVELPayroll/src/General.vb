@@ -34,6 +34,16 @@ Public Module General
         combo.Nodes.Add("Member").Tag = TPId.IDMember
     End Sub
 
+    ''' <summary>Widens the last column of a grid to fill the width the other columns leave.</summary>
+    Friend Sub MarkLastColumnFill(ByVal grid As GridExtensions.GridFacade)
+        If grid.ColCount < 1 Then Return
+        Dim used As Integer = 0
+        For c As Integer = 0 To grid.ColCount - 1
+            used += grid.Col(c).ColWidth
+        Next
+        grid.Col(grid.ColCount).ColWidth = Math.Max(0, grid.Parent.ClientSize.Width - used)
+    End Sub
+
     ''' <summary>Empties the text boxes inside container, also in its inner panels.</summary>
     Friend Sub ResetTextBox(ByVal container As Control)
         For Each c As Control In container.Controls

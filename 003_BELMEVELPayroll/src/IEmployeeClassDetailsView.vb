@@ -17,6 +17,13 @@ Public Interface IEmployeeClassDetailsView
 
     Function CreateEmployeeClassDetails() As IEmployeeClassDetails
 
+    ''' <summary>Removes the class details of an employee.</summary>
+    Sub DeleteByEmployeeID(ByVal empID As Object)
+    ''' <summary>Stores the class rows of the employee master's class grid for the employee.</summary>
+    Sub SaveData(ByVal grid As GridExtensions.GridFacade, ByVal empID As Integer)
+    ''' <summary>Loads the class details of an employee (Rows).</summary>
+    Sub FillEmpClassInfoByEmployeeID(ByVal empID As Object)
+
 #End Region
 
 End Interface

@@ -21,6 +21,19 @@ Partial Class frmEmployeeMaster
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
+        Me.Bar1 = New DevExpress.XtraBars.Bar()
+        Me.Label16 = New DevExpress.XtraEditors.LabelControl()
+        '
+        'Bar1
+        '
+        Me.Bar1.BarName = "Bar1"
+        Me.Bar1.Text = "Bar1"
+        '
+        'Label16
+        '
+        Me.Label16.Name = "Label16"
+        Me.Label16.Text = "PF No."
+        Me.Controls.Add(Me.Label16)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
     End Sub
 
@@ -122,4 +135,8 @@ Partial Class frmEmployeeMaster
     Private WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
     Private WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
     Private WithEvents Label17 As DevExpress.XtraEditors.LabelControl
+    ''' <summary>The bar of the record's commands (save, delete, navigation) the master mapping is given.</summary>
+    Friend Bar1 As DevExpress.XtraBars.Bar
+    ''' <summary>The label of the PF number input (txtPfNo).</summary>
+    Private WithEvents Label16 As DevExpress.XtraEditors.LabelControl
 End Class

@@ -397,9 +397,9 @@ Partial Friend Class frmEmployeeMaster : Inherits MasterBaseNew : Implements IDa
 
         classDtlsView = ComponentFactory.CreateView(ViewType.EmployeeClassDetailsView)
 
-        AddHandler classGrid.Grid.KeyDown, AddressOf ClassGrid_KeyDown
-        AddHandler classGrid.Grid.ValidateCell, AddressOf ClassGrid_ValidateCell
-        AddHandler classGrid.Grid.ValidateCellOnLostFocus, AddressOf ClassGrid_ValidateCellOnLostFocus
+        AddHandler classGrid.KeyDown, AddressOf ClassGrid_KeyDown
+        AddHandler classGrid.ValidateCell, AddressOf ClassGrid_ValidateCell
+        AddHandler classGrid.ValidateCellOnLostFocus, AddressOf ClassGrid_ValidateCellOnLostFocus
 
         With classGrid.Grid
             MarkLastColumnFill(classGrid.Grid)
@@ -487,7 +487,7 @@ Partial Friend Class frmEmployeeMaster : Inherits MasterBaseNew : Implements IDa
                         ' ID is taken from the Tag of column 0.
                         Common.SetRowData(classGrid.Grid, rowIndex - 1, EmployeeFields.EmpClassDtlID.ToString, (classGrid.Grid.Item(rowIndex, 0).Tag), t)
 
-                        If Me.IsNewEntryMode Then
+                        If Me.IsAddMode Then
                             ' In a new entry, row 1 starts on the joining date and each later row
                             ' copies the value from the row above. Editing the date afterwards
                             ' must keep the strictly-increasing rule.
@@ -553,20 +553,20 @@ Partial Friend Class frmEmployeeMaster : Inherits MasterBaseNew : Implements IDa
 
         ' When the selected payment item is Cash, both the weekly-off label and the weekly-off
         ' combo are disabled. The item is found by matching the displayed text.
-        lblWOName.Enabled = Not (CType(cmbPayment.Properties.Items.Item(CInt(cmbPayment.Properties.Items.IndexOf(cmbPayment.Text))), XPComboBoxItem).ItemValue = PaymentMode.Cash)
-        cmbWOName.Enabled = Not (CType(cmbPayment.Properties.Items.Item(CInt(cmbPayment.Properties.Items.IndexOf(cmbPayment.Text))), XPComboBoxItem).ItemValue = PaymentMode.Cash)
+        lblWOName.Enabled = Not (CType(cmbPayment.Properties.Items.Item(CInt(cmbPayment.Properties.Items.IndexOf(cmbPayment.Text))), Landevel.UI.XpComboItem).ItemData = eModeOfPayment.Cash)
+        cmbWOName.Enabled = Not (CType(cmbPayment.Properties.Items.Item(CInt(cmbPayment.Properties.Items.IndexOf(cmbPayment.Text))), Landevel.UI.XpComboItem).ItemData = eModeOfPayment.Cash)
 
     End Sub
 
     Private Sub cmbWorkStatus_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbWorkStatus.SelectedIndexChanged
         ' At most one of the retire date and the left date is enabled: Retired enables the retire
         ' date, Left enables the left date, and any other status disables both.
-        If cmbWorkStatus.SelectedValue = WorkStatus.Retired Then
+        If cmbWorkStatus.SelectedValue = eWorkStatus.Retired Then
             dtRetireDate.Enabled = True
             lblRetireDate.Enabled = True
             dtLeftDate.Enabled = False
             lblLeftDate.Enabled = False
-        ElseIf cmbWorkStatus.SelectedValue = WorkStatus.Left Then
+        ElseIf cmbWorkStatus.SelectedValue = eWorkStatus.Left Then
             dtLeftDate.Enabled = True
             lblLeftDate.Enabled = True
             dtRetireDate.Enabled = False

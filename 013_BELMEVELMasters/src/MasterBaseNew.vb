@@ -543,6 +543,100 @@ Public Class MasterBaseNew
         Dim w As IWindowID = TryCast(Me, IWindowID)
         If w IsNot Nothing Then Me.WindowID = w.GetWindowID()
     End Sub
+
+    Private ReadOnly mPnlMaster As New MasterPanel
+    Private Shared ReadOnly mTabMain As New MainTabSet
+
+    ''' <summary>The record this screen shows and the screen's own save, delete and reload.</summary>
+    Public ReadOnly Property m_pnlMaster As MasterPanel
+        Get
+            Return mPnlMaster
+        End Get
+    End Property
+
+    ''' <summary>The windows open in the main window's tabs.</summary>
+    Protected ReadOnly Property tabMain As MainTabSet
+        Get
+            Return mTabMain
+        End Get
+    End Property
+
+    ''' <summary>True while an existing record is altered (not added).</summary>
+    Protected ReadOnly Property IsEditMode As Boolean
+        Get
+            Return Not IsAddMode
+        End Get
+    End Property
+
+    ''' <summary>Runs the screen's save; True when it saved.</summary>
+    Protected Function m_SaveData() As Boolean
+        Return mPnlMaster.SaveData IsNot Nothing AndAlso mPnlMaster.SaveData.Invoke()
+    End Function
+
+    ''' <summary>The master's name must be given: an empty name keeps the focus (Cancel) and is marked.</summary>
+    Protected Sub MstValidate(ByVal sender As Object, ByRef cancel As Boolean)
+        Dim ctl As Control = CType(sender, Control)
+        cancel = ctl.Text.Trim() = String.Empty
+        If cancel Then SetError(ctl, "Name cannot be empty.") Else ClearError(ctl)
+    End Sub
+
+    ''' <summary>
+    ''' A text input of a page of the screen: leading and trailing blanks are dropped. Guess: these
+    ''' inputs are optional, so any text is accepted (label names the input).
+    ''' </summary>
+    Protected Sub AEIPageTextValidate(ByVal ctl As Control, ByVal label As Control, ByRef cancel As Boolean)
+        ctl.Text = ctl.Text.Trim()
+        cancel = False
+    End Sub
+
+    ''' <summary>A memo (several lines) input of a page: as AEIPageTextValidate.</summary>
+    Protected Sub AEIPageMemoValidate(ByVal ctl As Control, ByVal label As Control, ByRef cancel As Boolean)
+        AEIPageTextValidate(ctl, label, cancel)
+    End Sub
+
+    ''' <summary>An e-mail address input: empty when allowEmpty, else an address (name@domain); a wrong one keeps the focus (Cancel) and is marked.</summary>
+    Protected Sub AEIEmailTextValidate(ByVal sender As Object, ByVal label As Control, ByVal allowEmpty As Boolean, ByRef cancel As Boolean)
+        Dim ctl As Control = CType(sender, Control)
+        Dim text As String = ctl.Text.Trim()
+        cancel = Not ((allowEmpty AndAlso text = String.Empty) OrElse System.Text.RegularExpressions.Regex.IsMatch(text, "^[^@\s]+@[^@\s]+\.[^@\s]+$"))
+        If cancel Then SetError(ctl, "Enter a valid e-mail address.") Else ClearError(ctl)
+    End Sub
+
+    ''' <summary>A list input of a page: typed text must be one of its items (empty is accepted); else the focus stays (Cancel) and it is marked.</summary>
+    Protected Sub GetPageComboValidate(ByVal sender As Object, ByVal label As Control, ByRef cancel As Boolean)
+        Dim combo As ComboBox = TryCast(sender, ComboBox)
+        cancel = combo IsNot Nothing AndAlso combo.Text <> String.Empty AndAlso combo.FindStringExact(combo.Text) < 0
+        If cancel Then SetError(sender, "Choose an item of the list.") Else ClearError(sender)
+    End Sub
+
+    ''' <summary>
+    ''' A date input (sender): when required it must hold a date; it may not lie before
+    ''' notBefore (the joining date for the confirmation date) nor outside minDate/maxDate when
+    ''' given. A wrong date keeps the focus (Cancel) and is marked.
+    ''' </summary>
+    Public Sub DateValidation(ByVal form As Form, ByVal sender As Object, ByRef cancel As Boolean, ByVal required As Boolean, Optional ByVal label As Object = Nothing, Optional ByVal minDate As Object = Nothing, Optional ByVal maxDate As Object = Nothing, Optional ByVal notBefore As Object = Nothing)
+        Dim picker As Landevel.UI.XpDateTimePicker2 = TryCast(sender, Landevel.UI.XpDateTimePicker2)
+        If picker Is Nothing Then Return
+        Dim value As Date = picker.DateValue
+        cancel = (required AndAlso value = Date.MinValue) OrElse
+                 (notBefore IsNot Nothing AndAlso value < CDate(notBefore)) OrElse
+                 (minDate IsNot Nothing AndAlso value < CDate(minDate)) OrElse
+                 (maxDate IsNot Nothing AndAlso value > CDate(maxDate))
+        If cancel Then SetError(picker, "Enter a valid date.") Else ClearError(picker)
+    End Sub
+
+    ''' <summary>Lets the user choose a picture file and shows it on pic (field names where it is stored).</summary>
+    Protected Sub LoadPictureToPictureBox(ByVal pic As Object, ByVal field As Object)
+        Using dlg As New OpenFileDialog
+            dlg.Filter = "Pictures|*.bmp;*.jpg;*.jpeg;*.gif;*.png|All files|*.*"
+            If dlg.ShowDialog(Me) = DialogResult.OK Then pic.Image = System.Drawing.Image.FromFile(dlg.FileName)
+        End Using
+    End Sub
+
+    ''' <summary>Takes the picture off pic.</summary>
+    Protected Sub DeletePhoto2(ByVal pic As Object)
+        pic.Image = Nothing
+    End Sub
     Protected Overridable Sub AfterMasterSave2(ByVal e As MasterSaveEventArgs)
 
     End Sub

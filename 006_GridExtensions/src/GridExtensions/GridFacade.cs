@@ -41,7 +41,56 @@ namespace GridExtensions
         public bool Enabled { get { return grid.Enabled; } set { grid.Enabled = value; } }
 
         public int Row { get { return grid.CurrentCell.RowIndex; } set { grid.CurrentCell.MoveTo(value, grid.CurrentCell.ColIndex); } }
-        public int Col { get { return grid.CurrentCell.ColIndex; } set { grid.CurrentCell.MoveTo(grid.CurrentCell.RowIndex, value); } }
+        /// <summary>A column by number, or by name: its heading without blanks ("Apply From" is ApplyFrom).</summary>
+        public GridColumnFacade Col(object col) { return new GridColumnFacade(grid, ColIndex(col)); }
+
+        /// <summary>The cell of a row in the column named colName (see Col).</summary>
+        public GridStyleInfo this[int rowIndex, string colName] { get { return grid[rowIndex, ColIndex(colName)]; } }
+
+        private int ColIndex(object col)
+        {
+            string name = col as string;
+            if (name == null) return Convert.ToInt32(col);
+            for (int c = 0; c <= grid.ColCount; c++)
+                if (string.Equals(grid[0, c].Text.Replace(" ", ""), name, StringComparison.OrdinalIgnoreCase)) return c;
+            throw new ArgumentException("No column " + name, "col");
+        }
+
+        /// <summary>The row a new entry is typed in: the last row. Guess: the grid keeps one blank row at its end.</summary>
+        public int NewRow { get { return grid.RowCount; } }
+
+        /// <summary>Whether the row navigator (first-row buttons) of the grid shows; kept as set.</summary>
+        public bool FirstRowNavigatorVisibility { get; set; }
+
+        /// <summary>Copies the values of a row's cells (from column 0 on) into items.</summary>
+        public void GetRowItems(int rowIndex, object[] items)
+        {
+            for (int c = 0; c < items.Length && c <= grid.ColCount; c++) items[c] = grid[rowIndex, c].CellValue;
+        }
+
+        /// <summary>Marks the column layout set up by the screen as fixed. Guess: the flag is only kept.</summary>
+        public void LockControls() { ColumnsLocked = true; }
+
+        public bool ColumnsLocked { get; private set; }
+
+        /// <summary>Lets the user type in a column's cells or not.</summary>
+        public void SetColEditable(int colIndex, bool editable)
+        {
+            for (int r = 1; r <= grid.RowCount; r++) grid[r, colIndex].ReadOnly = !editable;
+        }
+
+        /// <summary>The lookup columns: the column filled by picking (with the ID and other columns it writes, its format and its list).</summary>
+        public System.Collections.Generic.Dictionary<int, object[]> LookUpColumns { get; } = new System.Collections.Generic.Dictionary<int, object[]>();
+
+        public void AddLookUpColumn(int colToFill, int colID, int colFrom, int colTo, object format, object attributes)
+        {
+            LookUpColumns[colToFill] = new object[] { colID, colFrom, colTo, format, attributes };
+        }
+
+        /// <summary>The formatter of a column's values, by column.</summary>
+        public System.Collections.Generic.Dictionary<int, object> CustomFormats { get; } = new System.Collections.Generic.Dictionary<int, object>();
+
+        public void SetCustomFormatColumn(int colIndex, object formatter) { CustomFormats[colIndex] = formatter; }
         public int RowCount { get { return grid.RowCount; } set { grid.RowCount = value; } }
         public int ColCount { get { return grid.ColCount; } set { grid.ColCount = value; } }
         public GridModelRowColOperations Rows { get { return grid.Model.Rows; } }

@@ -54,6 +54,8 @@ namespace Syncfusion.Windows.Forms.Grid
         public object Tag { get; set; }
         public bool Enabled { get; set; } = true;
         public bool ReadOnly { get; set; }
+        /// <summary>The program's edit code of the cell: 0 editable, any other value read-only (kept in ReadOnly).</summary>
+        public int EditCode { get { return ReadOnly ? 1 : 0; } set { ReadOnly = value != 0; } }
         public bool IsEmpty { get; set; } = true;
         public GridValueType TextType { get; set; }
         public GridRangeInfo Range { get; set; }

@@ -1,0 +1,6 @@
+''' <summary>The views ComponentFactory.CreateView makes.</summary>
+Public Enum ViewType
+    EmployeeView
+    EmployeeClassDetailsView
+    ClassView
+End Enum
