@@ -53,6 +53,11 @@ Public Class EmployeeClassDetails
 
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
     End Sub
+    ''' <summary>Fills the entity from one row of its table.</summary>
+    Public Sub LoadDataRow(ByVal row As DataRow) Implements IEmployeeClassDetails.LoadDataRow
+        FillFromDataRow(row)
+    End Sub
+
     ''' <summary>
     ''' Always Nothing, because GetView below returns Nothing.
     ''' </summary>
@@ -215,6 +220,14 @@ Public Class EmployeeClassDetails
         End Set
     End Property
 
+    ''' <summary>The ID of the employee class these details belong to (0 without one).</summary>
+    Public ReadOnly Property CompanyClassID() As Integer Implements IEmployeeClassDetails.CompanyClassID
+        Get
+            If m_oEmployeeClass Is Nothing Then Return 0
+            Return m_oEmployeeClass.PrimaryKey
+        End Get
+    End Property
+
     Public Property EmployeeClass() As IEmployeeClass Implements IEmployeeClassDetails.EmployeeClass
         Get
             Return Me.m_oEmployeeClass
@@ -375,6 +388,49 @@ Public Class EmployeeClassDetailsView
     Public Function CreateEmployeeClassDetails() As IEmployeeClassDetails Implements IEmployeeClassDetailsView.CreateEmployeeClassDetails
         Return New EmployeeClassDetails(Me)
     End Function
+
+    ''' <summary>The class details of the employee loaded last (FillEmpClassInfoByEmployeeID).</summary>
+    Public ReadOnly Property Rows As New DataTable
+
+    Private Shared Function Open() As System.Data.SqlClient.SqlConnection
+        Dim cn As New System.Data.SqlClient.SqlConnection(BELMEVEL.SqlClientConnectionString(BELMEVEL.GetDatabase()))
+        cn.Open()
+        Return cn
+    End Function
+
+    Public Sub DeleteByEmployeeID(ByVal empID As Object) Implements IEmployeeClassDetailsView.DeleteByEmployeeID
+        Using cn = Open(), cmd As New System.Data.SqlClient.SqlCommand("DELETE FROM EmployeeClassDetails WHERE EmpID = @emp", cn)
+            cmd.Parameters.AddWithValue("@emp", empID)
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Rows 1 on of the grid: class (column 1, its ID in the Tag of column 0), apply-from date
+    ''' (2) and basic salary (3); empty rows are skipped. Guess: the table's columns.
+    ''' </summary>
+    Public Sub SaveData(ByVal grid As GridExtensions.GridFacade, ByVal empID As Integer) Implements IEmployeeClassDetailsView.SaveData
+        Using cn = Open()
+            For r As Integer = 1 To grid.RowCount
+                If grid(r, 1).Text = "" Then Continue For
+                Using cmd As New System.Data.SqlClient.SqlCommand("INSERT INTO EmployeeClassDetails (EmpID, EmployeeClassID, ApplyFrom, BasicRate) VALUES (@emp, @class, @from, @rate)", cn)
+                    cmd.Parameters.AddWithValue("@emp", empID)
+                    cmd.Parameters.AddWithValue("@class", If(grid(r, 0).Tag, DBNull.Value))
+                    cmd.Parameters.AddWithValue("@from", If(grid(r, 2).CellValue, DBNull.Value))
+                    cmd.Parameters.AddWithValue("@rate", If(grid(r, 3).CellValue, DBNull.Value))
+                    cmd.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+    End Sub
+
+    Public Sub FillEmpClassInfoByEmployeeID(ByVal empID As Object) Implements IEmployeeClassDetailsView.FillEmpClassInfoByEmployeeID
+        Rows.Clear()
+        Using cn = Open(), da As New System.Data.SqlClient.SqlDataAdapter("SELECT * FROM EmployeeClassDetails WHERE EmpID = @emp ORDER BY ApplyFrom", cn)
+            da.SelectCommand.Parameters.AddWithValue("@emp", If(empID, DBNull.Value))
+            da.Fill(Rows)
+        End Using
+    End Sub
 
     ''' <summary>
     ''' Returns the first matching row as an entity. Returns Nothing when there is no DataSet,

@@ -37,6 +37,22 @@ Public Class EmployeeClassRelationView
     End Property
 #Region "Public Methods"
 
+    ''' <summary>The employee that owns these relations (Nothing without one).</summary>
+    Public ReadOnly Property OwnerView() As IEmployee Implements IEmployeeClassRelationView.OwnerView
+        Get
+            Return TryCast(m_OwnerEntity, IEmployee)
+        End Get
+    End Property
+
+    ''' <summary>The XML of every relation in the view, one after another.</summary>
+    Public Function GetXML() As String Implements IEmployeeClassRelationView.GetXML
+        Dim xml As String = ""
+        For i As Integer = 0 To Count - 1
+            xml &= CType(GetEntity(i), EmployeeClassRelation).GetXML()
+        Next
+        Return xml
+    End Function
+
     ''' <summary>
     ''' Returns Nothing when no row has the given id.
     ''' </summary>

@@ -47,4 +47,8 @@ Public Interface IEmployeeClassDetails
 
 #End Region
 
+    ''' <summary>Fills the entity from one row of its table.</summary>
+    Sub LoadDataRow(ByVal row As DataRow)
+    ''' <summary>The ID of the employee class these details belong to (0 without one).</summary>
+    ReadOnly Property CompanyClassID() As Integer
 End Interface

@@ -45,7 +45,7 @@ Public Class Attendance
                                  "D.OutTime As 'EndTime', " & _
                                  "DATEDIFF(second,convert(datetime,d.intime,108),convert(datetime,d.outtime,108))-3600 AS Diff " & _
                                  "FROM D_ATTENDANCE_DAILY A INNER JOIN D_ATTENDANCE_DETAILS D ON A.ID = D.D_Attendance_DailyID  WHERE D.ParentID = " & _
-                                  mDailyAttendanceDataset.MainTable.AttendanceIdMainColumn.ColumnName.ToString
+                                  mDailyAttendanceDataset.PayRoll_DailyAttendanceTable.IDColumn.ColumnName.ToString
 
         Return strSQL
 
@@ -79,7 +79,7 @@ Public Class Attendance
                         "E ON L.EMP_ID = E.ID " & _
                         "INNER JOIN MD_DEPARTMENT ON E.DEPARTMENT_ID = MD_DEPARTMENT.ID " & _
                         "LEFT JOIN MD_LEAVE ON L.LEAVE_ID = MD_LEAVE.ID " & _
-                        "WHERE L.Dated = " & mDailyAttendanceDataset.DailyAttendanceTable.DatedColumn.ColumnName.ToString
+                        "WHERE L.Dated = " & mDailyAttendanceDataset.PayRoll_DailyAttendanceTable.CurrentDateColumn.ColumnName.ToString
 
         Return strSQL
     End Function
@@ -95,13 +95,13 @@ Public Class Attendance
     Public Sub FillAttendanceDetailsData()
         Dim da As SqlClient.SqlDataAdapter
         da = TBF.GetDataAdapter(Me.GetDailyAttendanceDetails.ToString)
-        da.Fill(Me.mDailyAttendanceDataset.DailyAttendanceDetailsTable)
+        da.Fill(Me.mDailyAttendanceDataset.PayRoll_DailyAttendanceDetailsTable)
     End Sub
 
     Public Sub FillDailyAttendance()
         Dim da As SqlClient.SqlDataAdapter
         da = TBF.GetDataAdapter(Me.GetDailyAttendance.ToString)
-        da.Fill(Me.mDailyAttendanceDataset.DailyAttendanceTable)
+        da.Fill(Me.mDailyAttendanceDataset.PayRoll_DailyAttendanceTable)
     End Sub
 
     ''' <summary>
@@ -121,7 +121,7 @@ Public Class Attendance
                                      ByVal UnitID As Integer, _
                                      ByVal ClassDtlsID As Integer)
 
-        Dim pParmArray(12) As SqlClient.SqlParameter
+        Dim pParmArray(11) As SqlClient.SqlParameter
         pParmArray(0) = New SqlClient.SqlParameter("@Dated", CurrentDate)
         pParmArray(1) = New SqlClient.SqlParameter("@EMP_ID", EmpID)
         pParmArray(2) = New SqlClient.SqlParameter("@RESULT", Result)
@@ -162,7 +162,7 @@ Public Class Attendance
                                      ByVal UnitID As Integer, _
                                      ByVal ClassDtlsID As Integer)
 
-        Dim pParmArray(12) As SqlClient.SqlParameter
+        Dim pParmArray(11) As SqlClient.SqlParameter
         pParmArray(0) = New SqlClient.SqlParameter("@Dated", CurrentDate)
         pParmArray(1) = New SqlClient.SqlParameter("@EMP_ID", EmpID)
         pParmArray(2) = New SqlClient.SqlParameter("@RESULT", Result)
@@ -193,7 +193,7 @@ Public Class Attendance
                                             ByVal OutTime As DateTime, _
                                             ByVal IsLocked As Boolean)
 
-        Dim pParmArray(4) As SqlClient.SqlParameter
+        Dim pParmArray(3) As SqlClient.SqlParameter
         pParmArray(0) = New SqlClient.SqlParameter("@D_Attendance_DailyID", ParentID)
         pParmArray(1) = New SqlClient.SqlParameter("@InTime", InTime)
         pParmArray(2) = New SqlClient.SqlParameter("@OutTime", OutTime)
@@ -216,7 +216,7 @@ Public Class Attendance
                                             ByVal ID As Long, _
                                             ByVal IsLocked As Boolean)
 
-        Dim pParmArray(4) As SqlClient.SqlParameter
+        Dim pParmArray(3) As SqlClient.SqlParameter
         pParmArray(0) = New SqlClient.SqlParameter("@ID", ID)
         pParmArray(1) = New SqlClient.SqlParameter("@InTime", InTime)
         pParmArray(2) = New SqlClient.SqlParameter("@OutTime", OutTime)
