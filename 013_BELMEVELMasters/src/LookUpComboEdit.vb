@@ -17,6 +17,17 @@ Namespace Global.BELMEVEL.UI
         Public Property XIgnoreInvisibleColumns() As Boolean
         Public Property XMandatoryField() As String
 
+        ''' <summary>Tab (forward True) or Shift+Tab, taken only while a handler is attached.</summary>
+        Public Event ProcessTabKey(ByVal forward As Boolean)
+
+        Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
+            If (keyData = Keys.Tab OrElse keyData = (Keys.Tab Or Keys.Shift)) AndAlso ProcessTabKeyEvent IsNot Nothing Then
+                RaiseEvent ProcessTabKey(keyData = Keys.Tab)
+                Return True
+            End If
+            Return MyBase.ProcessDialogKey(keyData)
+        End Function
+
         ''' <summary>The drop-down list; its focused row is the selected one.</summary>
         Public ReadOnly Property View() As Landevel.UI.XpLookUpView
             Get
