@@ -303,7 +303,7 @@ Partial Public Class frmManufacturingProcessOrder
         MfgOrder.AttachmentId = mVoucher.AttachmentId
 
         MfgOrder.ProjectId = CInt(cboProject.ItemData)
-        MfgOrder.MoStatus = CType(cboMOStatus.ItemDataLong, ENUM_MANUFACTURING_STATUS)
+        MfgOrder.MoStatus = CType(cboMOStatus.ItemDataLong, eProcessStatus)
 
     End Function
 
@@ -701,7 +701,7 @@ Partial Public Class frmManufacturingProcessOrder
 
     Private Sub cboMOStatus_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
         If MfgOrder.MoStatus = cboMOStatus.ItemDataLong Then Exit Sub
-        MfgOrder.MoStatus = CType(cboMOStatus.ItemDataLong, ENUM_MANUFACTURING_STATUS)
+        MfgOrder.MoStatus = CType(cboMOStatus.ItemDataLong, eProcessStatus)
     End Sub
 
     Private Sub DTP_VoucherDate_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)

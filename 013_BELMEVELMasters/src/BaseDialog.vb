@@ -1,6 +1,7 @@
 Namespace Global.BELMEVEL.Transaction
 Public Class BaseDialog
     Inherits DevExpress.XtraEditors.XtraForm
+    Implements IBaseDialog
     Public QuitUnConditionally As Boolean
 
     Event CloseUnConditionally(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
@@ -19,6 +20,28 @@ Public Class BaseDialog
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyCode As System.Windows.Forms.Keys) As Boolean
         Return False
     End Function
+
+    Private Function ShowDialogAsBaseDialog() As DialogResult Implements IBaseDialog.ShowDialog
+        Return ShowDialog()
+    End Function
+
+    Private Property OwnerAsBaseDialog() As Form Implements IBaseDialog.Owner
+        Get
+            Return Owner
+        End Get
+        Set(ByVal value As Form)
+            Owner = value
+        End Set
+    End Property
+
+    Private Property QuitUnConditionallyAsBaseDialog() As Boolean Implements IBaseDialog.QuitUnConditionally
+        Get
+            Return QuitUnConditionally
+        End Get
+        Set(ByVal value As Boolean)
+            QuitUnConditionally = value
+        End Set
+    End Property
 
     Private Sub BaseDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
