@@ -13,6 +13,8 @@ Public Class VoucherPrintFactory
     Public PageSettings As PageSettings
     Public VouchersID As Integer
     Public PrintInVoucherFormat As Boolean
+    ''' <summary>The kind of document printed ("Sales", ...); names its print settings.</summary>
+    Public ProductType As String
     Public voucher As DRADEREL.Voucher
 
     Private dtBankDetails As DataTable

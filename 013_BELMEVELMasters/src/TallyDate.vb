@@ -44,6 +44,28 @@ Namespace Global.BELMEVEL.UI.Controls
         Public Property OutOfRangeErrorMessage() As String
         Public Property Border3DStyle() As Border3DStyle
 
+        ''' <summary>The date of the voucher the box shows: its Value.</summary>
+        Public Property VoucherDate() As Date
+            Get
+                Return Value
+            End Get
+            Set(ByVal value As Date)
+                Me.Value = value
+            End Set
+        End Property
+
+        ' Looks-only settings the voucher screens' designers set; stored.
+        Public Property CentsSeparator() As Char
+        Public Property DateSeparator() As String
+        Public Property DayName() As String
+        Public Property DayNumber() As Integer
+        Public Property IsVoucherTypeBaseDateFormat() As Boolean
+        Public Property MonthName() As String
+        Public Property MonthNo() As Integer
+        Public Property SetDateFormat() As enumDateFormatType
+        Public Property ShowToolTips() As Boolean
+        Public Property YearOfDate() As Integer
+
         ''' <summary>False makes the box read-only.</summary>
         Public Property AllowEditing() As Boolean
             Get

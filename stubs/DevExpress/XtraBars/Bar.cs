@@ -36,6 +36,15 @@ namespace DevExpress.XtraBars
         /// <summary>The MenuStrip showing this bar (after the manager has built it).</summary>
         public MenuStrip Strip { get { return strip; } }
 
+        /// <summary>The links of the bar whose item is not hidden.</summary>
+        public System.Collections.Generic.List<LinkPersistInfo> GetVisibleLinks()
+        {
+            var list = new System.Collections.Generic.List<LinkPersistInfo>();
+            foreach (LinkPersistInfo link in LinksPersistInfo)
+                if (link.Item != null && link.Item.Visibility != BarItemVisibility.Never) list.Add(link);
+            return list;
+        }
+
         private void Relink() { if (strip != null) Build(); }
 
         internal void Build()

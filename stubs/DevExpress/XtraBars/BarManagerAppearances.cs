@@ -8,5 +8,6 @@ namespace DevExpress.XtraBars
     {
         public AppearanceObject ItemsFont { get; } = new AppearanceObject();
         public AppearanceObject DockedBar { get; } = new AppearanceObject();
+        public AppearanceObject MenuItem { get; } = new AppearanceObject();
     }
 }

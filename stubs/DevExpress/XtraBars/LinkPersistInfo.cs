@@ -8,6 +8,9 @@ namespace DevExpress.XtraBars
         public LinkPersistInfo(BarItem item, bool beginGroup, string caption) : this(item, beginGroup) { Caption = caption; }
         public string Caption { get; set; }
         public LinkPersistInfo(BarItem item) : this(item, false) { }
+        public LinkPersistInfo(BarItem item, BarItemPaintStyle paintStyle) : this(item, false) { PaintStyle = paintStyle; }
+        public LinkPersistInfo(BarItem item, BarItemPaintStyle paintStyle, bool beginGroup) : this(item, beginGroup) { PaintStyle = paintStyle; }
+        public BarItemPaintStyle PaintStyle { get; set; }
         public LinkPersistInfo(BarItem item, bool beginGroup) { Item = item; BeginGroup = beginGroup; }
 
         public BarItem Item { get; set; }

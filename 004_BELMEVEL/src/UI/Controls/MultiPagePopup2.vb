@@ -8,6 +8,13 @@ Namespace UI.Controls
 
         Public Event PopupCancelClick As EventHandler
 
+        ''' <summary>The popup's page area.</summary>
+        Public ReadOnly Property Popup1() As New MultiPagePopupPage With {.Dock = DockStyle.Fill}
+
+        Public Sub New()
+            Controls.Add(Popup1)
+        End Sub
+
         Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
             If keyData = Keys.Escape Then
                 HidePopup()

@@ -14,6 +14,7 @@ namespace Syncfusion.Windows.Forms.Tools.XPMenus
         public int ImageListIndex { get { return ImageIndex; } set { ImageIndex = value; } }
         public bool Enabled { get; set; } = true;
         public string ToolTipText { get; set; }
+        public string ButtonText { get; set; }
 
         public event EventHandler Click;
 
