@@ -83,6 +83,11 @@ Public Class frmPrintPreview
 
     End Sub
 
+    ''' <summary>Empties the template list.</summary>
+    Private Sub CleanListBox()
+        ListBox1.Items.Clear()
+    End Sub
+
     Private Sub PreviewGenerated(ByVal sender As Object)
     End Sub
 
