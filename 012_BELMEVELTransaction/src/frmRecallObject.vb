@@ -108,6 +108,17 @@ Public Class frmRecallObject
     Public Overloads Function ShowDialog() As System.Windows.Forms.DialogResult Implements IRecallObject.ShowDialog
         Return Me.ShowDialog("REC", " Recall ", True)
     End Function
+    ''' <summary>
+    ''' Shows the window modally under the caption given (trimmed); formCode names the window,
+    ''' centerScreen True opens it in the middle of the screen.
+    ''' </summary>
+    Private Overloads Function ShowDialog(ByVal formCode As String, ByVal caption As String, ByVal centerScreen As Boolean) As System.Windows.Forms.DialogResult
+        Me.Tag = formCode
+        Me.Text = caption.Trim()
+        If centerScreen Then Me.StartPosition = FormStartPosition.CenterScreen
+        Return MyBase.ShowDialog()
+    End Function
+
     Private Sub frmRecallObject_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.GridLoad()
     End Sub

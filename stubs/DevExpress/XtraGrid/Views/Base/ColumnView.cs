@@ -65,6 +65,13 @@ namespace DevExpress.XtraGrid.Views.Base
             return drv == null ? null : drv.Row;
         }
 
+        /// <summary>The row object (DataRowView of a bound table) shown at rowHandle; null when none.</summary>
+        public object GetRow(int rowHandle)
+        {
+            if (GridControl == null || rowHandle < 0 || rowHandle >= GridControl.Rows.Count) return null;
+            return GridControl.Rows[rowHandle].DataBoundItem;
+        }
+
         public DataRow GetFocusedDataRow() { return GetDataRow(FocusedRowHandle); }
 
         public object GetRowCellValue(int rowHandle, string fieldName)
