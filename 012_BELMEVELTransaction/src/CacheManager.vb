@@ -50,5 +50,14 @@ Namespace Global.BELMEVEL.Cache
             Return dt.Copy()
         End Function
 
+        ''' <summary>Drops the cached query results whose SQL names the table (read again on next use).</summary>
+        Public Shared Sub RemoveCachedTables(ByVal table As String)
+            SyncLock _tables
+                For Each sql As String In New List(Of String)(_tables.Keys)
+                    If sql.IndexOf(table, StringComparison.OrdinalIgnoreCase) >= 0 Then _tables.Remove(sql)
+                Next
+            End SyncLock
+        End Sub
+
     End Class
 End Namespace
