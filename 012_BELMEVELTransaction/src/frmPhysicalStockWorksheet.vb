@@ -115,10 +115,10 @@ Public Class frmPhysicalStockWorksheet
         Dim sortedCols As New List(Of SortInfo)
 
         ' Sort by voucher number (ascending)
-        sortedCols.Add(New SortInfo("Voucher No.", ColumnSortOrder.Ascending))
+        sortedCols.Add(New SortInfo(Reports.ColumnSortOrder.Ascending, "Voucher No."))
 
         ' Then by product name
-        sortedCols.Add(New SortInfo("Product", ColumnSortOrder.Ascending))
+        sortedCols.Add(New SortInfo(Reports.ColumnSortOrder.Ascending, "Product"))
 
         Return sortedCols
     End Function
