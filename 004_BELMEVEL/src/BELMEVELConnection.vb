@@ -22,4 +22,19 @@ Public Class BELMEVELConnection
         Return New DBMisc().GetDataTableSQL(sql)
     End Function
 
+    ''' <summary>Fills table (made when Nothing) with the rows of the query, in place of its rows.</summary>
+    Public Shared Sub FillDataTable(ByVal sql As String, ByRef table As DataTable)
+        If table Is Nothing Then table = New DataTable
+        table.Clear()
+        table.Merge(SQLExecuteDataTable(sql), False, MissingSchemaAction.Add)
+    End Sub
+
+    ''' <summary>The stock item of tblItems with the ID; Nothing when there is none.</summary>
+    Public Shared Function GetItemOnID(ByVal itemID As Integer) As DRADEREL.Item
+        Dim dt As DataTable = New DBMisc().GetDataTableSQL("SELECT ItemID, ItemCode, Itemname, StockGroupID FROM tblItems WHERE ItemID = @p0", itemID)
+        If dt.Rows.Count = 0 Then Return Nothing
+        Dim r As DataRow = dt.Rows(0)
+        Return New DRADEREL.Item With {.ItemID = CInt(r("ItemID")), .ItemCode = r("ItemCode").ToString(), .ItemName = r("Itemname").ToString(), .StockGroupID = If(IsDBNull(r("StockGroupID")), 0, CInt(r("StockGroupID")))}
+    End Function
+
 End Class

@@ -15,4 +15,9 @@ Public Class UserException
         MyBase.New(message)
         Me.Kind = kind
     End Sub
+
+    ''' <summary>Tells the user the message.</summary>
+    Public Sub ShowUserMessage()
+        MessageBox.Show(Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+    End Sub
 End Class

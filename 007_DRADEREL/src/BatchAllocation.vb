@@ -43,4 +43,18 @@ Imports BELMEVEL
 
     Public ReadOnly Property NetRate As Decimal Implements IBatchAllocation.NetRate
 
+    ''' <summary>The batch's ID in BatchMaster.</summary>
+    Public Property BatchID As Integer
+    Public Property ExpirationDate As Date
+
+    ''' <summary>The batch's manufacturing date: MfdOn.</summary>
+    Public Property ManufacturingDate As Date
+        Get
+            Return MfdOn
+        End Get
+        Set(ByVal value As Date)
+            MfdOn = value
+        End Set
+    End Property
+
 End Class

@@ -79,6 +79,8 @@ Imports BELMEVEL
     End Property
 
     Public Property LedgerID As Integer
+    ''' <summary>The BatchMaster row of the item's batch (physical stock worksheet).</summary>
+    Public Property BatchMasterID As Integer
     Public Property ReferenceID As Integer
     Public Property ReferenceAllocation As Integer
     Public Property AdditionalCost As Decimal

@@ -14,6 +14,22 @@ Public Class BaseDialog
         MyBase.New()
     End Sub
 
+    ''' <summary>True while the dialog holds changes not yet accepted.</summary>
+    Public ReadOnly Property IsDirty() As Boolean
+
+    Public Sub SetDirty(ByVal dirty As Boolean)
+        _IsDirty = dirty
+    End Sub
+
+    ''' <summary>
+    ''' Accepts the dialog: raises Accept; unless a handler cancels it, the dialog's result is OK.
+    ''' </summary>
+    Public Sub AcceptData()
+        Dim e As New System.ComponentModel.CancelEventArgs
+        RaiseEvent Accept(Me, e)
+        If Not e.Cancel Then DialogResult = DialogResult.OK
+    End Sub
+
     ''' <summary>
     ''' Every key is reported unhandled and the base is skipped.
     ''' </summary>

@@ -25,6 +25,12 @@ namespace Syncfusion.Windows.Forms.Grid
         public bool ReadOnly { get; set; }
         public bool ThemesEnabled { get; set; }
 
+        /// <summary>The grid's data rows and cells, counted from 0.</summary>
+        public GridDataBoundGridTable Table { get { return new GridDataBoundGridTable(this); } }
+
+        /// <summary>The number of data rows (the header row not counted).</summary>
+        public int DataRowCount { get { return RowCount; } }
+
         /// <summary>The data row of the current cell (1 is the first data row, 0 the header).</summary>
         public int Row { get { return CurrentCell.RowIndex; } }
 
