@@ -16,6 +16,24 @@ Public Class MasterSaveEventArgs
     Public Cancel As Boolean
     ''' <summary>The kind of row the save made (a new master or a changed one).</summary>
     Public TransactionType As eSaveModeType
+    ''' <summary>A saved voucher: its ID, date, cheque, narration and total, and the accounting
+    ''' allocation written for it; Success tells the save went through.</summary>
+    Public VouchersID As Integer
+    Public VoucherDate As Date
+    Public ChqNo As String
+    Public ChqDate As Date
+    Public Narration As String
+    Public Amount As Decimal
+    Public AccountingAllocationID As Integer
+    Public Success As Boolean
+    ''' <summary>Whether the screen's state was saved, and whether the save was the server's.</summary>
+    Public SaveState As Boolean
+    Public IsServerSave As Boolean
+    ''' <summary>Set when the saved master is a stock item (then StockItem is it).</summary>
+    Public IsItemMaster As Boolean
+    Public StockItem As Object
+    ''' <summary>The business rule the saved object broke, NO_ERROR when none.</summary>
+    Public FunctionalException As ENUM_FUNCTIONAL_EXCEPTIONS
 
     Public Sub New()
     End Sub
@@ -23,6 +41,17 @@ Public Class MasterSaveEventArgs
     Public Sub New(ByVal sWindowID As String, ByVal eMode As eSaveModeType)
         WindowID = sWindowID
         Mode = eMode
+    End Sub
+
+    ''' <summary>A voucher that was saved.</summary>
+    Public Sub New(ByVal iVouchersID As Integer, ByVal sChqNo As String, ByVal dChqDate As Date, ByVal dVoucherDate As Date, ByVal sNarration As String, ByVal dAmount As Decimal)
+        VouchersID = iVouchersID
+        ChqNo = sChqNo
+        ChqDate = dChqDate
+        VoucherDate = dVoucherDate
+        Narration = sNarration
+        Amount = dAmount
+        Success = True
     End Sub
 
     Public Sub New(ByVal sWindowID As String, ByVal eMode As eSaveModeType, ByVal iID As Integer)
