@@ -107,4 +107,20 @@ Public Class frmDisplayAttachments
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         Me.Close()
     End Sub
+    ''' <summary>The picture shown in the dialog's header.</summary>
+    Public Property Image As Image
+
+    ''' <summary>The icon of a file type: a blank 16x16 picture where the type has none here.</summary>
+    Private Function GetDefaultBitMap(ByVal sName As String) As Bitmap
+        Return New Bitmap(16, 16)
+    End Function
+
+    ''' <summary>Opens the attached file with the program its type is registered to.</summary>
+    Private Sub DisplayAttachmentFiles(ByVal filename As String)
+        Process.Start(filename)
+    End Sub
+
+    Private Sub ShowMessageBox(ByVal message As String)
+        BELMEVELMessageBox.Information(message)
+    End Sub
 End Class

@@ -144,7 +144,7 @@ Partial Public Class frmPOS_New
         ' The ID goes in as a parameter, so VoucherID travels as a value and never becomes part of
         ' the SQL text.
         cmd = New SqlCommand("DELETE FROM tblVouchers WHERE ID = @ID", cnn)
-        cmd.Parameters.AddWithValue("@ID", VoucherID)
+        cmd.Parameters.AddWithValue("@ID", VouchersID)
         ' ExecuteNonQuery needs an open connection, so GetSQLConnection must hand back one that is
         ' already open. The affected-row count is discarded, so an ID that matches no row passes
         ' without any signal.
@@ -587,4 +587,34 @@ Partial Public Class frmPOS_New
     ''' </summary>
     Public Delegate Sub FillMSRDetailsInPOSPaymentEventHandler()
 
+    ''' <summary>Asks whether to delete the voucher; True on Yes.</summary>
+    Private Function ConfirmDelete() As Boolean
+        Return BELMEVELMessageBox.Show("Delete this voucher?", Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes
+    End Function
+
+    ''' <summary>An open SqlClient connection to the company database (the ADO one's, without its provider).</summary>
+    Private Function GetSQLConnection() As SqlConnection
+        Dim parts = BELMEVELConnection.belmevelDBconn.ConnectionString.Split(";"c).Where(Function(p) Not p.Trim().StartsWith("Provider=", StringComparison.OrdinalIgnoreCase))
+        Dim cnn As New SqlConnection(String.Join(";", parts))
+        cnn.Open()
+        Return cnn
+    End Function
+
+    ''' <summary>Clears the screen for a new voucher.</summary>
+    Private Sub InitNew()
+        EmptyFill()
+    End Sub
+
+    ''' <summary>Drops the item, ledger and unit lists read for the screen, so the next use reads them afresh.</summary>
+    Private Sub RefreshCache()
+        dtItemName = Nothing
+        dtLedgerName = Nothing
+        dtUnitsforConversion = Nothing
+    End Sub
+
+    ''' <summary>Shows the message of the step under way (e.g. "Saving..") in the title bar.</summary>
+    Private Sub Show123(ByVal message As String, ByVal caption As String)
+        ProgressMessage = message
+        Text = caption & " - " & message
+    End Sub
 End Class

@@ -12,6 +12,14 @@ Namespace Global.BELMEVEL.UI.Controls
             MaxLength = 10
         End Sub
 
+        ''' <summary>Set when the date was changed; the screen clears it once saved.</summary>
+        Public Property IsDirty() As Boolean
+
+        Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
+            IsDirty = True
+            MyBase.OnTextChanged(e)
+        End Sub
+
         ''' <summary>The date typed; the text when set.</summary>
         Public Overridable Property Value() As Date
             Get
