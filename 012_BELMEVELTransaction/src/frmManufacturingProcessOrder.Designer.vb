@@ -38,6 +38,11 @@ Partial Class frmManufacturingProcessOrder
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Private WithEvents pnlOptionalPostDated As System.Windows.Forms.Panel
     Friend WithEvents chkOptional As Landevel.UI.XpCheckBox
+    Friend WithEvents lblOptional As System.Windows.Forms.Label
+    Friend WithEvents lblCancelled As System.Windows.Forms.Label
+    Friend WithEvents lblAuditted As System.Windows.Forms.Label
+    Friend WithEvents Textboxattach1 As Landevel.UI.XpTextBoxFilter
+    Friend WithEvents Textboxattach2 As Landevel.UI.XpTextBoxFilter
     Friend WithEvents FlowLayoutBorderPanel1 As FlowLayoutBorderPanel
     Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents lblOrderNumber As Syncfusion.Windows.Forms.Tools.AutoLabel

@@ -15,6 +15,19 @@ Partial Public Class frmManufacturingProcessOrder
     Private internalMemoryCache As CacheManager
     Private MfgOrder As ManufacturingOrder
     Private dtItemName As DataTable
+    ' The order voucher on screen: its ID (-1 while new), type, and its audited/cancelled/
+    ' memorized/optional state.
+    Private mVoucherId As Integer = -1
+    Private mVoucherTypeId As Integer
+    Private mVoucherTypeAbbr As String = String.Empty
+    Private IsAuditted As Boolean
+    Private IsCancelled As Boolean
+    Private IsMemorized As Boolean
+    Private IsOptional As Boolean
+    ' Whether printing uses the query-based templates 1 and 2 (features TLMOPRINTTEMPLATE1/2).
+    Private QueryBasedPrintMoNo As Boolean
+    Private QueryBasedPrintMoNo2 As Boolean
+    Private sSQLCmd As String
     Public Sub New(ByVal iVouchersID As Integer, ByVal bMemorizedDocument As Boolean, Optional ByVal MemorizeDate As Date = Nothing, Optional ByVal IsAccountingMode As Boolean = False)
         MyBase.New()
         InitializeComponent()

@@ -12,6 +12,12 @@ Namespace Global.BELMEVEL.UI.Controls
             MaxLength = 10
         End Sub
 
+        ''' <summary>The years of the financial-year range the screen allows (shown in the calendar / accepted).</summary>
+        Public Property MaxCalendarYear() As Integer
+        Public Property MinCalendarYear() As Integer
+        Public Property MaxValueYear() As Integer
+        Public Property MinValueYear() As Integer
+
         ''' <summary>Set when the date was changed; the screen clears it once saved.</summary>
         Public Property IsDirty() As Boolean
 

@@ -73,6 +73,49 @@ Public Class AutoCompleteCombo
 
 
 
+#Region " List filled from a query or table "
+    Private ReadOnly itemDescriptions As New List(Of String)
+
+    ''' <summary>The selected entry's data as a whole number (0 when none); setting it selects the entry with that data.</summary>
+    <System.ComponentModel.Browsable(False), System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Hidden)>
+    Public Property ItemDataLong() As Integer
+        Get
+            Dim d As Object = ItemData
+            If d Is Nothing OrElse IsDBNull(d) OrElse Not IsNumeric(d) Then Return 0
+            Return CInt(d)
+        End Get
+        Set(ByVal value As Integer)
+            ItemData = value
+        End Set
+    End Property
+
+    ''' <summary>The description (the column after the text) of the selected entry's row; "" when none.</summary>
+    Public ReadOnly Property ItemDescription() As String
+        Get
+            If SelectedIndex < 0 OrElse SelectedIndex >= itemDescriptions.Count Then Return String.Empty
+            Return itemDescriptions(SelectedIndex)
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Replaces the entries with the rows of a DataTable or of a query (SQL text, run on the
+    ''' company database): column boundColumn is each entry's data, the next its text, the one
+    ''' after (when there is one) its description.
+    ''' </summary>
+    Public Sub Populate(ByVal source As Object, ByVal boundColumn As Integer)
+        Dim dt As DataTable = TryCast(source, DataTable)
+        If dt Is Nothing Then dt = BELMEVELConnection.SQLExecuteDataTable(CStr(source))
+        BeginUpdate()
+        Items.Clear()
+        itemDescriptions.Clear()
+        For Each row As DataRow In dt.Rows
+            AddItem(CStr(row(boundColumn + 1) & ""), row(boundColumn))
+            itemDescriptions.Add(If(dt.Columns.Count > boundColumn + 2, CStr(row(boundColumn + 2) & ""), String.Empty))
+        Next
+        EndUpdate()
+    End Sub
+#End Region
+
 #Region " Settings the report dialogs set "
     ''' <summary>How the list is sorted.</summary>
     Public Enum SortOrderType
