@@ -28,6 +28,12 @@ Partial Public Class frmManufacturingProcessOrder
     Private QueryBasedPrintMoNo As Boolean
     Private QueryBasedPrintMoNo2 As Boolean
     Private sSQLCmd As String
+    ' The manufacturing order voucher type's abbreviation, the stock item class of the items an
+    ' order makes, and the title of messages meant for the user.
+    Private Const sMOAbbr As String = "MO"
+    Private Const sFIN_PRODUCT As String = "Finished Product"
+    Private Const sUSSERMESSAGE As String = "User Message"
+    Private Const CtrlUp As Keys = Keys.Control Or Keys.Up
     Public Sub New(ByVal iVouchersID As Integer, ByVal bMemorizedDocument As Boolean, Optional ByVal MemorizeDate As Date = Nothing, Optional ByVal IsAccountingMode As Boolean = False)
         MyBase.New()
         InitializeComponent()
@@ -751,4 +757,9 @@ Partial Public Class frmManufacturingProcessOrder
     Private Sub btnAttachments_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAttachments.Click
         AttachmentChecking(Me.btnAttachments, Me.lblAttachments)
     End Sub
+    ''' <summary>The date a new voucher of the type starts with: today.</summary>
+    Private Function GetVoucherDate(ByVal voucherTypeAbbr As String) As Date
+        Return Date.Today
+    End Function
+
 End Class
