@@ -24,6 +24,17 @@ Public Class frmCommissionJournal
 
     Private OldVoucher As CommissionJournal
     Private drMultiplier As Integer
+    ' Screen state: the grid to focus, whether details were loaded, the first activation, a key
+    ' was pressed in the grid, list changes are taken, a voucher is being loaded, and the
+    ' no-entry case; IsModified tells unsaved changes.
+    Private activeGrid As Control
+    Private _DetailLoaded As Boolean
+    Private _IsFirstTime As Boolean = True
+    Private _RowChanged As Boolean
+    Private _FillActive As Boolean = True
+    Private _IsModifiedLoading As Boolean
+    Private _IsNoEntryForStockOrNoEntryForNoteBook As Boolean
+    Private IsModified As Boolean
 
 #Region " GridColumns - ECOL "
     ''' <summary>
@@ -82,7 +93,7 @@ Public Class frmCommissionJournal
     Protected Overrides Sub AfterMasterSave2(ByVal e As MasterSaveEventArgs)
         MyBase.AfterMasterSave2(e)
 
-        If Not IsEditMode AndAlso _DetailLoaded Then
+        If Not IsInEditMode AndAlso _DetailLoaded Then
             EmptyFill()
         End If
 
@@ -124,7 +135,7 @@ Public Class frmCommissionJournal
     Protected Overrides Sub Delete()
         MyBase.Delete()
 
-        If Not IsEditMode Then
+        If Not IsInEditMode Then
             MyBase.IVoucher = GetObject("Commission Journal")
         Else
             OldVoucher = MyBase.IVoucher
@@ -724,5 +735,15 @@ Public Class frmCommissionJournal
 #End Region
 
 #End Region
+
+    ''' <summary>Marks the voucher on screen as changed since it was loaded or saved.</summary>
+    Private Sub SetModified()
+        IsModified = True
+    End Sub
+
+    ''' <summary>Marks the voucher on screen as unchanged.</summary>
+    Private Sub ResetModified()
+        IsModified = False
+    End Sub
 
 End Class

@@ -46,6 +46,9 @@ Partial Public Class frmPOS
     ''' </summary>
     Private Enum eCol : [ItemName] = 3 : [ActualQty] : [BilledQty] : [Rate] : [Per] : [Discount] : [Amount] : End Enum
     Private Enum eColPayment : [Heading] = 1 : [Narration] : End Enum
+    ' The invoice numbering of the voucher type: prefix, suffix, last number used and whether numbering is on ("0" = off).
+    Private Enum eVoucherPrefixInfo : [Prefix] : [Suffix] : [CurrentNumber] : [Frozen] : End Enum
+    Private VoucherPrefix_Local(eVoucherPrefixInfo.Frozen) As String
     Private Invoice As InvoiceVoucher
     Private AmountToCalculate As Decimal
     Private VoucherTypeId, OldLedgerId As Integer
