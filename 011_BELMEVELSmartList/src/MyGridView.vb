@@ -5,6 +5,12 @@ Imports DevExpress.XtraGrid
 
 Public Class MyGridView
     Inherits DevExpress.XtraGrid.Views.Grid.GridView
+    ''' <summary>View settings the screens set: drag and drop onto the view, the filter panel's
+    ''' Apply button, a footer kept in view while scrolling, and Excel-like formatting on export.</summary>
+    Public Property AllowDrop As Boolean
+    Public Property ApplyFilterButtonEnabled As Boolean
+    Public Property FooterIsFixed As Boolean
+    Public Property FormatExcel As Boolean
     ''' <summary>
     ''' True for any non-empty format string; VB compares Nothing equal to "", so a null format
     ''' gives False.

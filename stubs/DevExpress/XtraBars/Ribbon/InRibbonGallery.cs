@@ -5,6 +5,7 @@ namespace DevExpress.XtraBars.Ribbon
     public class InRibbonGallery : BaseGallery
     {
         public bool FixedHoverImageSize { get; set; }
+        public bool AllowHoverImages { get; set; }
         public DevExpress.Utils.Locations ItemImageLocation { get; set; }
     }
 }

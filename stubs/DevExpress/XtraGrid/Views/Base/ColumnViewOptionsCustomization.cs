@@ -10,5 +10,6 @@ namespace DevExpress.XtraGrid.Views.Base
         public bool AllowQuickHideColumns { get; set; } = true;
         public bool AllowSort { get; set; } = true;
         public bool AllowGroup { get; set; } = true;
+        public bool AllowRowSizing { get; set; }
     }
 }

@@ -9,6 +9,7 @@ namespace DevExpress.XtraGrid.Views.Base
         public bool ShowGroupPanel { get; set; } = true;
         public bool ShowDetailButtons { get; set; } = true;
         public bool ShowAutoFilterRow { get; set; }
+        public bool AllowHtmlDrawHeaders { get; set; }
         public bool RowAutoHeight { get; set; }
         public bool ShowFooter { get; set; }
         public bool ColumnAutoWidth { get; set; } = true;
