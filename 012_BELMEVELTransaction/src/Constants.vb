@@ -7,6 +7,14 @@ Public Class Constants
     Public Const MainLocation As Integer = 2
     Public Const PrimaryBatch As String = "Primary Batch"
 
+    ''' <summary>Save-dialog filters of the export formats.</summary>
+    Public Const EXCEL_FILTER As String = "Excel Files (*.xls)|*.xls"
+    Public Const PDF_FILTER As String = "PDF Files (*.pdf)|*.pdf"
+    Public Const HTML_FILTER As String = "HTML Files (*.html)|*.html"
+    Public Const MHTML_FILTER As String = "MHT Files (*.mht)|*.mht"
+    Public Const RTF_FILTER As String = "RTF Files (*.rtf)|*.rtf"
+    Public Const TEXT_FILTER As String = "Text Files (*.txt)|*.txt"
+
     ''' <summary>
     ''' V_ITEM and V_INVENTORYDETAILS share the value "I", so a comparison against one also matches
     ''' the other.
