@@ -12,6 +12,15 @@ Imports System.Globalization
     Inherits BaseChildEntity
     Implements ITaxBillAllocation
 
+    ' Bill-wise service tax (frmServiceTaxBillwiseDetails): the bill the tax is set against.
+    Public Property BillRefID As Integer
+    Public Property Number As Integer
+    Public Property DebitAmount As Decimal
+    Public Property CreditAmount As Decimal
+    Public Property BillReference As String
+    ''' <summary>New Ref, Agst Ref, On Account (RefType) or Transaction.</summary>
+    Public Property TransactionType As String
+
 #Region " Member Variables "
 
     ''' <summary>

@@ -7,6 +7,16 @@ Imports DAL
 Partial Friend Class frmServiceTaxBillwiseDetails
     Implements IServiceTaxBillWise
 
+    ' Reference types of a bill row (RefType) and the values a bill allocation takes.
+    Private Const NewRef As String = RefType.NewRef
+    Private Const AgstRef As String = RefType.AgstRef
+    Private Const On_account As String = RefType.OnAccount
+    ''' <summary>The reference type of a bill already used in a receipt.</summary>
+    Private Const Transaction As String = "Transaction"
+    ''' <summary>The bill reference of an on-account row (no bill behind it).</summary>
+    Private Const ZeroId As Integer = 0
+    Private Const Dr As String = "Dr"
+
     ''' <summary>
     ''' Form controls must exist before any property below writes to them, so InitializeComponent
     ''' runs in the constructor.

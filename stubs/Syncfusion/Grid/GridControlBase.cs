@@ -396,7 +396,7 @@ namespace Syncfusion.Windows.Forms.Grid
                 editing = false;
                 OnSaveCellInfo(e);
                 if (e.Cancel) { editing = true; editBox.Focus(); return false; }
-                if (!e.Handled) model[cc.RowIndex, cc.ColIndex].CellValue = ConvertValue(s.Text, model[cc.RowIndex, cc.ColIndex].CellValueType);
+                if (!e.Handled) { model[cc.RowIndex, cc.ColIndex].CellValue = ConvertValue(s.Text, model[cc.RowIndex, cc.ColIndex].CellValueType); model.Rows[cc.RowIndex].CellChanged = true; }
                 OnCurrentCellAcceptedChanges(EventArgs.Empty);
             }
             editing = false;

@@ -20,6 +20,8 @@ namespace Syncfusion.Windows.Forms.Grid
         }
         public bool VisibleInGridControl { get { return !Hidden; } set { Hidden = !value; } }
         public bool AllowCollapsing { get; set; }
+        /// <summary>True once a cell of the row was edited by the user.</summary>
+        public bool CellChanged { get; set; }
 
         /// <summary>The header cell's text (row 0 of a column, column 0 of a row).</summary>
         public string Caption
