@@ -12,6 +12,20 @@ Namespace Global.BELMEVEL.UI.Controls
             MaxLength = 10
         End Sub
 
+        ''' <summary>The years of the financial-year range the screen allows (shown in the calendar / accepted).</summary>
+        Public Property MaxCalendarYear() As Integer
+        Public Property MinCalendarYear() As Integer
+        Public Property MaxValueYear() As Integer
+        Public Property MinValueYear() As Integer
+
+        ''' <summary>Set when the date was changed; the screen clears it once saved.</summary>
+        Public Property IsDirty() As Boolean
+
+        Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
+            IsDirty = True
+            MyBase.OnTextChanged(e)
+        End Sub
+
         ''' <summary>The date typed; the text when set.</summary>
         Public Overridable Property Value() As Date
             Get
@@ -43,6 +57,28 @@ Namespace Global.BELMEVEL.UI.Controls
         Public Property EnforceValidation() As Boolean
         Public Property OutOfRangeErrorMessage() As String
         Public Property Border3DStyle() As Border3DStyle
+
+        ''' <summary>The date of the voucher the box shows: its Value.</summary>
+        Public Property VoucherDate() As Date
+            Get
+                Return Value
+            End Get
+            Set(ByVal value As Date)
+                Me.Value = value
+            End Set
+        End Property
+
+        ' Looks-only settings the voucher screens' designers set; stored.
+        Public Property CentsSeparator() As Char
+        Public Property DateSeparator() As String
+        Public Property DayName() As String
+        Public Property DayNumber() As Integer
+        Public Property IsVoucherTypeBaseDateFormat() As Boolean
+        Public Property MonthName() As String
+        Public Property MonthNo() As Integer
+        Public Property SetDateFormat() As enumDateFormatType
+        Public Property ShowToolTips() As Boolean
+        Public Property YearOfDate() As Integer
 
         ''' <summary>False makes the box read-only.</summary>
         Public Property AllowEditing() As Boolean
