@@ -31,4 +31,8 @@ Imports BELMEVEL
     Public Property Code As String
     Public Property ExciseQuantity As Decimal Implements IExciseAllocation.ExciseQuantity
 
+    ''' <summary>Guess: marks the current values as the committed ones before a popup edits them (nothing is tracked here).</summary>
+    Public Sub AcceptChanges()
+    End Sub
+
 End Class

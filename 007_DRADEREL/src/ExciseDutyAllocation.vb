@@ -12,4 +12,17 @@ Public Class ExciseDutyAllocation
     Public Property ExciseDutyAssessableValue() As Decimal Implements BELMEVEL.IExciseDutyAllocation.ExciseDutyAssessableValue
     Public Property ExciseDutyPerUnit() As Decimal Implements BELMEVEL.IExciseDutyAllocation.ExciseDutyPerUnit
     Public Property IsManufacturerDetails() As Boolean Implements BELMEVEL.IExciseDutyAllocation.IsManufacturerDetails
+    ''' <summary>Duty quantity, rate and the duty amounts by kind, as the manufacturing excise dialog shows them.</summary>
+    Public Property Quantity() As Decimal
+    Public Property Rate() As Decimal
+    Public Property BasicExciseDutyAmount() As Decimal
+    Public Property CVDAmount() As Decimal
+    Public Property SADAmount() As Decimal
+    Public Property ADEAmount() As Decimal
+    Public Property NCCDAmount() As Decimal
+    Public Property ADHELCESSAmount() As Decimal
+
+    ''' <summary>Guess: marks the current values as the committed ones before a popup edits them (nothing is tracked here).</summary>
+    Public Sub AcceptChanges()
+    End Sub
 End Class

@@ -15,6 +15,18 @@ Public Class frmExciseManufacturingDetailsForPurchase
 
 #Region " Variable Declaration "
     Private mvParam As ParamExciseDetails
+    Private mParamExciseDetails As ParamExciseDetails
+    Private mParameters As ParamExciseDetails
+    Private mOpeningBalance As Object
+    Private Const COL_EAD As Integer = 0
+    Private Const COL_QUANTITY As Integer = 1
+    Private Const COL_RATE As Integer = 2
+    Private Const COL_AMOUNT As Integer = 3
+    Private Const COL_CVDAMOUNT As Integer = 4
+    Private Const COL_SADAMOUNT As Integer = 5
+    Private Const COL_ADEAMOUNT As Integer = 6
+    Private Const COL_NCCDAMOUNT As Integer = 7
+    Private Const COL_ADECESSAMOUNT As Integer = 8
 #End Region
 #Region "Properties"
     ''' <summary>
@@ -223,6 +235,13 @@ Public Class frmExciseManufacturingDetailsForPurchase
 #End Region
 
 #Region " GetExciseDutyAllocationObject "
+
+    ''' <summary>The duty allocation held in the row's tag; a new one when the row has none.</summary>
+    Private Function GetExciseDutyAllocationObject(ByVal iRow As Integer) As DRADEREL.ExciseDutyAllocation
+        Dim ead As DRADEREL.ExciseDutyAllocation = TryCast(Me.grd.GetCellInfo(iRow, COL_EAD).Tag, DRADEREL.ExciseDutyAllocation)
+        If ead Is Nothing Then ead = New DRADEREL.ExciseDutyAllocation : Me.grd.GetCellInfo(iRow, COL_EAD).Tag = ead
+        Return ead
+    End Function
 
     ''' <summary>
     ''' Scans rows 0 through RowCount inclusive, and the last row whose EAD tag is set wins.
