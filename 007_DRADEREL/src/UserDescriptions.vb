@@ -8,6 +8,11 @@ Public Class UserDescriptions
         GetXML = XMLInterface.Serialize(Me)
     End Function
 
+    ''' <summary>Appends a new, empty description line.</summary>
+    Public Overloads Sub Add()
+        MyBase.Add(New UserDescription())
+    End Sub
+
     Friend Sub Save(ByVal InventoryID As Int32, ByVal index As Int32)
         'Delete and add new collection
         TPLUSPLUS.DB.ExecuteNonQuery(GetSQLString())

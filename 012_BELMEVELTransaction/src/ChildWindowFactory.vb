@@ -205,4 +205,6 @@ Public Class ParamDescription
     Public bQuitUnConditionally As Boolean          ' to show message box
     Public IA As DRADEREL.InventoryAllocation
     Public Invoice As DRADEREL.InvoiceVoucher
+    ''' <summary>Ledger summary mode: the description is a party address shown in 40-character lines of one column.</summary>
+    Public LedgerSummaryMode As Boolean
 End Class

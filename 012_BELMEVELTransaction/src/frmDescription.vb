@@ -18,6 +18,27 @@ Partial Class frmDescription
     End Sub
 
     Private RowPosition, RateOfDuty_Row As Integer
+    ''' <summary>Guess: the framed group the paint handler draws; not placed by the designer.</summary>
+    Private GroupBox3 As New GroupBox
+
+    ''' <summary>
+    ''' Shortcut keys of the dialog: Escape cancels, Ctrl+Enter accepts, Tab/Shift+Tab move the
+    ''' selection in the grid; anything else is left to the form.
+    ''' </summary>
+    Private Overloads Function ProcessCmdKey(ByVal keyData As Keys, ByRef msg As Message, ByVal grid As DataEntryGrid) As M_ShortCutCall
+        Select Case keyData
+            Case Keys.Escape
+                Me.DialogResult = DialogResult.Cancel : Me.Close()
+                Return M_ShortCutCall.M_Cancel_Click
+            Case Keys.Control Or Keys.Enter
+                Me.DialogResult = DialogResult.OK : Me.Close()
+                Return M_ShortCutCall.M_Ok_Click
+            Case Keys.Tab, Keys.Shift Or Keys.Tab
+                grid.MoveFocus(keyData = Keys.Tab)
+                Return M_ShortCutCall.M_ChangeSelection
+        End Select
+        Return M_ShortCutCall.M_None
+    End Function
 
     Dim mParam As ParamDescription
     Public Property Parameters() As ParamDescription Implements IDescription.Parameters
@@ -76,7 +97,7 @@ Partial Class frmDescription
 
 
             .ExcelLikeCurrentCell = True
-            .GridVisualStyles = GridVisualStyles.Office2007Black
+            .GridVisualStyles = Syncfusion.Windows.Forms.GridVisualStyles.Office2007Black
             .ControlInfo.RowHeaders.Add.Text = ""
 
             .ExcelLikeSelectionFrame = True

@@ -11,7 +11,7 @@ using System.Windows.Forms;
 
 namespace Syncfusion.Windows.Forms.Grid
 {
-    public enum GridResizeToFitOptions { None, IncludeHeaders, NoShrinkSize }
+    public enum GridResizeToFitOptions { None, IncludeHeaders, NoShrinkSize, UseDefaults }
 
     public class GridControlBase : Control
     {

@@ -19,6 +19,9 @@ namespace Syncfusion.Windows.Forms.Grid
         }
 
         public void SetSize(int index, int size) { this[index] = size; }
+
+        /// <summary>Sizes the range's rows or columns to their contents: here they keep the default size.</summary>
+        public void ResizeToFit(GridRangeInfo range, GridResizeToFitOptions options) { model.OnChanged(); }
         public void SetRange(int from, int to, int size) { for (int i = from; i <= to; i++) sizes[i] = size; model.OnChanged(); }
 
         internal void Shift(int from, int delta)
