@@ -277,6 +277,12 @@ Public Class frmEditVouchers
         CustimizeSingleGroupBand(Me.GridView1)
     End Sub
 
+    ''' <summary>Both date editors of the filter get the list screens' date format.</summary>
+    Private Sub CustomizeDateControls()
+        commonFunctionsLib.CustomizeDateControl(Me.dtFromVoucherDate)
+        commonFunctionsLib.CustomizeDateControl(Me.dtToVoucherDate)
+    End Sub
+
     Private Sub frmEditVouchers_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CustomizeDateControls()
     End Sub
