@@ -638,4 +638,10 @@ Public Class AccountingAllocation
     Public Property StockItemName As String Implements IAccountingAllocation.StockItemName
     Public Property SerialNos As List(Of ISerialNumber) = New List(Of ISerialNumber) Implements IAccountingAllocation.SerialNos
 
+    ''' <summary>Guess: the ledger posted to, by code, as the POS payment dialog fills it.</summary>
+    Public ReadOnly Property oLedger As New LedgerReference
+    ''' <summary>Debit and credit amounts of a tender posting.</summary>
+    Public Property dDebit As Decimal
+    Public Property dCredit As Decimal
+
 End Class

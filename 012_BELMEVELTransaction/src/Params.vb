@@ -38,6 +38,12 @@ Public Class ParamPOSPayment
     ''' a caller assigns it.
     ''' </summary>
     Public msrs As List(Of Msr)
+    ''' <summary>The invoice's payment data: its date and the tender postings merged into it.</summary>
+    Public oDRADERELDataContract As New DRADERELDataContract
+    ''' <summary>Pending cash, credit card and bank postings of the tender rows.</summary>
+    Public oCashAccountingAllocation As DRADEREL.AccountingAllocation
+    Public oCreditCardAccountingAllocation As DRADEREL.AccountingAllocation
+    Public oBankAccountingAllocation As DRADEREL.AccountingAllocation
 End Class
 Public Class ParamUnits
     Public IA As DRADEREL.InventoryAllocation

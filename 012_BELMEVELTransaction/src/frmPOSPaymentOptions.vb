@@ -12,6 +12,28 @@ Imports CommandMapper
 Partial Public Class frmPOSPaymentOptions
     Implements IPOSPayment
 
+    ''' <summary>Guess: the tender rows of the payment grid (cash, cards and cheques per bank).</summary>
+    Private Const CASH As Integer = 1
+    Private Const CARD_SB As Integer = 2
+    Private Const CARD_CR As Integer = 3
+    Private Const CARD_HDFC As Integer = 4
+    Private Const CHEQUE_SB As Integer = 5
+    Private Const CHEQUE_CR As Integer = 6
+    Private Const CHEQUE_HDFC As Integer = 7
+    ''' <summary>Guess: the column with the cost centre + ledger code of the tender, and the amount received.</summary>
+    Private Const COL_BANKCASH As Integer = 1
+    Private Const COL_AMOUNT As Integer = 3
+
+    ''' <summary>A field named with its table: TABLE.FIELD.</summary>
+    Private Function MakeField(ByVal table As String, ByVal field As String) As String
+        Return table & "." & field
+    End Function
+
+    ''' <summary>The grid's width without its row header, to share among the columns.</summary>
+    Private Function CalculateUsableWidth(ByVal grid As Syncfusion.Windows.Forms.Grid.GridControl) As Integer
+        Return grid.ClientSize.Width - grid.ColWidths(0)
+    End Function
+
 #Region "Variables"
     Private mPayment As ParamPOSPayment
 #End Region

@@ -56,6 +56,7 @@ namespace Syncfusion.Windows.Forms.Grid
         public GridCellModelBase CellModel { get; set; }
         public string Format { get; set; }
         public object Tag { get; set; }
+        public string Description { get; set; }
         public bool Enabled { get; set; } = true;
         public bool ReadOnly { get; set; }
         public bool IsEmpty { get; set; } = true;
