@@ -644,4 +644,23 @@ Public Class AccountingAllocation
     Public Property dDebit As Decimal
     Public Property dCredit As Decimal
 
+    ''' <summary>The ledger's id and name under the names the excise payment screen uses (LedgerID, LedgerName).</summary>
+    Public Property AccountingLedgerID As Integer
+        Get
+            Return LedgerID
+        End Get
+        Set(ByVal value As Integer)
+            LedgerID = value
+        End Set
+    End Property
+    Public ReadOnly Property AccountingLedgerName As String
+        Get
+            Return LedgerName
+        End Get
+    End Property
+    ''' <summary>Date the duty accrues (duty take date), and the cheque/instrument number and date of the posting.</summary>
+    Public Property AccrualDate As Date
+    Public Property InstrumentNo As String
+    Public Property InstrumentDate As Date
+
 End Class

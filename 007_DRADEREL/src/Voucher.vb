@@ -33,6 +33,18 @@ Imports Extension
             Return mAccountingAllocations
         End Get
     End Property
+    ''' <summary>The voucher's accounting allocations as AccountingAllocation objects (a list taken from LIST_ACCOUNTINGALLOCATIONS; the allocations themselves are shared).</summary>
+    Public ReadOnly Property AccountingAllocations() As List(Of AccountingAllocation)
+        Get
+            Return LIST_ACCOUNTINGALLOCATIONS.OfType(Of AccountingAllocation)().ToList()
+        End Get
+    End Property
+    ''' <summary>Guess: the voucher's amount, the total of the allocations after the first (party) one.</summary>
+    Public ReadOnly Property TotalAmount() As Decimal
+        Get
+            Return AccountingAllocations.Skip(1).Sum(Function(a) a.Amount)
+        End Get
+    End Property
     Public Property AutoCostLevel As String Implements IGeneralVoucher.AutoCostLevel
     Public Property ClassName As String Implements IGeneralVoucher.ClassName
     Public Property PartyLedgerName As String Implements IGeneralVoucher.PartyLedgerName
