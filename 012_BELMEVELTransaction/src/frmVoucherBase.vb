@@ -57,6 +57,12 @@ Public Class frmVoucherBase
     ''' <summary>The columns of the voucher list the screen offers (id##caption*width... as the lists read them).</summary>
     Protected ListColumns As String = String.Empty
     Protected AutoNumber As Boolean
+    ''' <summary>The voucher list of the screen: its groups, the procedure that lists the vouchers and that procedure's parameters.</summary>
+    Protected GroupList As String()
+    Protected ListSP As String = String.Empty
+    Protected ListSPParams As FilterParam()
+    ''' <summary>The kind of voucher the screen enters.</summary>
+    Protected VoucherType As VoucherTypes
     Protected SaveMasterTime As Boolean = True
     Protected PageSignature As String = String.Empty
     Protected IsChildForm As Boolean
@@ -199,6 +205,16 @@ Public Class frmVoucherBase
 
 #Region " Save helpers "
     ''' <summary>Tells the screen a voucher was saved: AfterMasterSave2, then the MasterSaved event.</summary>
+    ''' <summary>The next voucher number of the type on that date (numbering of the voucher type).</summary>
+    Protected Function GetNewVoucherNumber(ByVal voucherDate As Date, ByVal voucherTypeID As Integer) As String
+        Return Global.BELMEVEL.NumberingVoucher.GetNewVoucherNumber(voucherDate, voucherTypeID)
+    End Function
+
+    ''' <summary>The next voucher number of the screen's voucher type today.</summary>
+    Protected Function GetNewVoucherNumber() As String
+        Return GetNewVoucherNumber(Date.Today, VoucherTypeID)
+    End Function
+
     Protected Sub OnMasterSave(ByVal e As MasterSaveEventArgs)
         IsSaved = True
         AfterMasterSave2(e)

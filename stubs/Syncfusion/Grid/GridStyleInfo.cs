@@ -57,6 +57,17 @@ namespace Syncfusion.Windows.Forms.Grid
         public string Format { get; set; }
         public object Tag { get; set; }
         public string Description { get; set; }
+        /// <summary>Cell fields of the older voucher grid the excise screen was written for (stored):
+        /// display format, fore/back colour as OLE colour numbers, column width, right-to-left,
+        /// validated mark, and the ledger id / amount the cell stands for.</summary>
+        public int CellVDF { get; set; }
+        public int CellFGC { get; set; }
+        public int CellBKC { get; set; }
+        public int ColWidth { get; set; }
+        public bool RightToLeft { get; set; }
+        public bool WasValidated { get; set; }
+        public int AccountingLedgerID { get; set; }
+        public decimal Amount { get; set; }
         public bool Enabled { get; set; } = true;
         public bool ReadOnly { get; set; }
         public bool IsEmpty { get; set; } = true;
