@@ -246,6 +246,58 @@ Public Class frmVoucherBase
         End Using
     End Function
 
+    ''' <summary>Runs a statement with parameters (@p0, @p1...) inside the open transaction; its first value.</summary>
+    Private Function ExecuteScalarInTrans(ByVal sql As String, ByVal ParamArray values() As Object) As Object
+        Using cmd As New SqlCommand(sql, _connection, _transaction)
+            For i As Integer = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, If(values(i), DBNull.Value))
+            Next
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Guess: writes one accounting allocation (ledger, amount, narration, instrument) of the voucher
+    ''' in the open transaction and gives its new id; ParentID links it to the allocation it offsets.
+    ''' </summary>
+    Protected Function InsertAccountingAllocations(ByVal iVoucherTypeID As Integer, ByVal iVouchersID As Integer, ByVal dVoucherDate As Date, ByVal iLedgerID As Integer, ByVal dAmount As Decimal, ByVal iParentID As Integer, ByVal sNarration As String, Optional ByVal dAccrualDate As Date = Nothing, Optional ByVal sInstrumentNo As String = Nothing, Optional ByVal dInstrumentDate As Date = Nothing, Optional ByVal iCostCentreID As Integer = 0, Optional ByVal iCurrencyID As Integer = 0, Optional ByVal dForexAmount As Decimal = 0, Optional ByVal sChqNo As String = Nothing) As Integer
+        Return CInt(ExecuteScalarInTrans("INSERT INTO AccountingAllocations (VouchersID, LedgerID, Amount, ParentID, Narration, AccrualDate, InstrumentNo, InstrumentDate) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7); SELECT SCOPE_IDENTITY()", _
+            iVouchersID, iLedgerID, dAmount, iParentID, sNarration, If(dAccrualDate = Nothing, Nothing, CObj(dAccrualDate)), If(sChqNo, sInstrumentNo), If(dInstrumentDate = Nothing, Nothing, CObj(dInstrumentDate))))
+    End Function
+
+    ''' <summary>
+    ''' Writes the voucher's master row (type, date, narration, amount) in the open transaction,
+    ''' keeps its id in VouchersID and links the given allocation to it. False when nothing was written.
+    ''' </summary>
+    Protected Function InsertVoucherMaster(ByVal iVoucherTypeID As Integer, ByVal dVoucherDate As Date, ByVal iAccountingAllocationID As Integer, Optional ByVal iPartyLedgerID As Integer = 0, Optional ByVal sVoucherNo As String = Nothing, Optional ByVal Narration As String = Nothing, Optional ByVal TransactionAmount As Decimal = 0) As Boolean
+        Dim id As Object = ExecuteScalarInTrans("INSERT INTO Vouchers (VoucherTypesID, VoucherDate, VoucherNo, Narration, Amount) VALUES (@p0, @p1, @p2, @p3, @p4); SELECT SCOPE_IDENTITY()", _
+            iVoucherTypeID, dVoucherDate, sVoucherNo, Narration, TransactionAmount)
+        If id Is Nothing OrElse IsDBNull(id) Then Return False
+        VouchersID = CInt(id)
+        ExecuteScalarInTrans("UPDATE AccountingAllocations SET VouchersID = @p0 WHERE ID = @p1", VouchersID, iAccountingAllocationID)
+        Return True
+    End Function
+
+    ''' <summary>Guess: records that the debit ledger was set off against the credit ledger for the amount (the two allocations named). False on failure.</summary>
+    Protected Function InsertVoucherDebitCreditDetails(ByVal iVoucherTypeID As Integer, ByVal iDebitLedgerID As Integer, ByVal iCreditLedgerID As Integer, ByVal dAmount As Decimal, ByVal iAllocationID As Integer, ByVal iParentAllocationID As Integer) As Boolean
+        Try
+            Dim db As New Global.BELMEVEL.DBMisc()
+            db.ExecSQLQuery("INSERT INTO VoucherDebitCreditDetails (VoucherTypeID, DebitLedgerID, CreditLedgerID, Amount, AccountingAllocationID, ParentAccountingAllocationID) VALUES (@p0, @p1, @p2, @p3, @p4, @p5)", iVoucherTypeID, iDebitLedgerID, iCreditLedgerID, dAmount, iAllocationID, iParentAllocationID)
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>Ends editing of the active control (its value is validated and kept).</summary>
+    Protected Sub EndEdit()
+        Me.Validate()
+    End Sub
+
+    ''' <summary>Guess: cheque number and date are entered only on voucher types whose cheque feature is on; here they stay as the designer shows them.</summary>
+    Protected Sub CheckChequeFeaturePositionForVoucherType(ByVal vt As VoucherTypes)
+    End Sub
+
     ''' <summary>Commits the transaction BeginTrans started and closes its connection.</summary>
     Protected Sub CommitTrans()
         If _transaction IsNot Nothing Then _transaction.Commit()
