@@ -31,6 +31,55 @@ Public Class frmExcisePymtRcptNew
 
     Private VDP As IVoucherDataProvider = Nothing
     Private colWidthIndexer As ArrayList
+    ''' <summary>An amount of nothing.</summary>
+    Private Const NIL As Decimal = 0
+
+    ''' <summary>Ledgers (ID, Name) under groups of the given group types.</summary>
+    Private Function GetLedgerListByGroupType1(ByVal groupTypes As Integer()) As DataTable
+        Dim names As New List(Of String)
+        Dim values As New List(Of Object)
+        For i As Integer = 0 To groupTypes.Length - 1
+            names.Add("@p" & i) : values.Add(groupTypes(i))
+        Next
+        Return New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT l.ID, l.Name FROM Ledger l INNER JOIN Groups g ON g.ID = l.GroupID WHERE g.GroupType IN (" & String.Join(", ", names.ToArray()) & ") ORDER BY l.Name", values.ToArray())
+    End Function
+
+    ''' <summary>An amount with Dr or Cr after it: positive is the ledger's own side (debit for debit-natured ledgers).</summary>
+    Private Function ReturnAmountwithDrCr(ByVal amount As Decimal, ByVal ledgerType As eLedgerType) As String
+        Dim isDebit As Boolean = (amount >= 0) = (ledgerType = eLedgerType.Debit)
+        Return Math.Abs(amount).ToString("#,##0.00") & If(isDebit, " Dr", " Cr")
+    End Function
+
+    ''' <summary>Moves the focus into the grid, on the given cell.</summary>
+    Private Sub SetFocusOnGrid(ByVal sender As Object, ByVal e As EventArgs, ByVal row As Integer, ByVal col As Integer)
+        Me.grd.Focus()
+        If row <= Me.grd.RowCount AndAlso col <= Me.grd.ColCount Then Me.grd.CurrentCell.MoveTo(row, col)
+    End Sub
+
+    ''' <summary>Gives the columns from startCol on the widths the header cells ask for (ColWidth).</summary>
+    Private Sub SetGridColumnWidth(ByVal grid As Syncfusion.Windows.Forms.Grid.GridControl, ByVal startCol As Integer)
+        For c As Integer = startCol To grid.ColCount
+            If grid(0, c).ColWidth > 0 Then grid.ColWidths(c) = grid(0, c).ColWidth
+        Next
+    End Sub
+
+    ''' <summary>Total width of the columns from startCol on.</summary>
+    Private Function GetTotalColumnWidthOfGrid(ByVal grid As Syncfusion.Windows.Forms.Grid.GridControl, ByVal startCol As Integer) As Integer
+        Dim w As Integer = 0
+        For c As Integer = startCol To grid.ColCount
+            w += grid.ColWidths(c)
+        Next
+        Return w
+    End Function
+
+    ''' <summary>The widths of the columns from startCol on, in order (to share the grid's width by).</summary>
+    Private Function GetGridColumnWidthInfo(ByVal grid As Syncfusion.Windows.Forms.Grid.GridControl, ByVal startCol As Integer) As ArrayList
+        Dim l As New ArrayList
+        For c As Integer = startCol To grid.ColCount
+            l.Add(grid.ColWidths(c))
+        Next
+        Return l
+    End Function
     Private dtLedgers As DataTable
     Private dtEOLLedgers As DataTable
 

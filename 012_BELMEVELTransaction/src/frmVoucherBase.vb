@@ -289,6 +289,13 @@ Public Class frmVoucherBase
         End Try
     End Function
 
+    ''' <summary>Add while a new voucher is entered, Edit once it has an id.</summary>
+    Protected ReadOnly Property FormEditMode() As Editmode
+        Get
+            Return If(VouchersID > 0, Editmode.Edit, Editmode.Add)
+        End Get
+    End Property
+
     ''' <summary>Ends editing of the active control (its value is validated and kept).</summary>
     Protected Sub EndEdit()
         Me.Validate()

@@ -114,6 +114,20 @@ Public Class AutoCompleteCombo
         Next
         EndUpdate()
     End Sub
+
+    ''' <summary>Replaces the entries with the rows of the table: valueField is each entry's data, textField its text.</summary>
+    Public Sub PopulateFromDataTable(ByVal dt As DataTable, ByVal valueField As String, ByVal textField As String)
+        BeginUpdate()
+        Items.Clear()
+        itemDescriptions.Clear()
+        If dt IsNot Nothing Then
+            For Each row As DataRow In dt.Rows
+                AddItem(CStr(row(textField) & ""), row(valueField))
+                itemDescriptions.Add(String.Empty)
+            Next
+        End If
+        EndUpdate()
+    End Sub
 #End Region
 
 #Region " Settings the report dialogs set "
