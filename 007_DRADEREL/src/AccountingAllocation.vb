@@ -663,4 +663,7 @@ Public Class AccountingAllocation
     Public Property InstrumentNo As String
     Public Property InstrumentDate As Date
 
+    ''' <summary>The ledger's balance before this voucher.</summary>
+    Public Property PreviousBalance As Decimal
+
 End Class

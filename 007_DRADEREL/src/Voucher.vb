@@ -45,6 +45,9 @@ Imports Extension
             Return AccountingAllocations.Skip(1).Sum(Function(a) a.Amount)
         End Get
     End Property
+    ''' <summary>Cheque/instrument number and date of the voucher; DBNull when not given.</summary>
+    Public Property InstrumentNo As Object
+    Public Property InstrumentDate As Object
     Public Property AutoCostLevel As String Implements IGeneralVoucher.AutoCostLevel
     Public Property ClassName As String Implements IGeneralVoucher.ClassName
     Public Property PartyLedgerName As String Implements IGeneralVoucher.PartyLedgerName

@@ -16,4 +16,6 @@ Interface IVoucherDataProvider
     Function GetDataForSecondLedgerCombo(ByVal sDrCr As String, Optional ByVal iRow As Integer = 0, Optional ByVal CurrencyID As Integer = 0) As DataTable
     Property ExtraData() As Hashtable
     Sub ClearCache()
+    ''' <summary>The first data row of the voucher grid.</summary>
+    ReadOnly Property StartRow As Integer
 End Interface

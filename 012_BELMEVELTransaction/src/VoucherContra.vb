@@ -10,6 +10,8 @@ Imports BELMEVEL.Transaction.Common
 Friend Class VoucherContra
     Inherits BaseVoucherDataProvider
     Implements IVoucherDataProvider
+    ''' <summary>The first data row of the voucher grid (row 0 is the header).</summary>
+    Public ReadOnly Property StartRow As Integer = 1 Implements IVoucherDataProvider.StartRow
 #Region "First ledger combo -  first row   -   debit"
     ''' <summary>
     ''' Despite the GetQuery prefix, both lookups return a DataTable rather than query text, and

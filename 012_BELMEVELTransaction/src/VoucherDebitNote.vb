@@ -10,6 +10,8 @@ Imports BELMEVEL.Transaction.Common
 Friend Class VoucherDebitNote
     Inherits BaseVoucherDataProvider
     Implements IVoucherDataProvider
+    ''' <summary>The first data row of the voucher grid (row 0 is the header).</summary>
+    Public ReadOnly Property StartRow As Integer = 1 Implements IVoucherDataProvider.StartRow
 #Region "First ledger combo -  first row   -   debit"
     Private Function GetQueryForFirstCrLedgerCombo(ByVal CurrencyID As Integer) As DataTable
     End Function

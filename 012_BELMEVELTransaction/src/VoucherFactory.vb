@@ -69,6 +69,8 @@ End Class
 Friend Class VoucherPayment
     Inherits BaseVoucherDataProvider
     Implements IVoucherDataProvider
+    ''' <summary>The first data row of the voucher grid (row 0 is the header).</summary>
+    Public ReadOnly Property StartRow As Integer = 1 Implements IVoucherDataProvider.StartRow
 
     Private nvc As Hashtable
 
@@ -133,6 +135,8 @@ End Class
 Friend Class VoucherReceipt
     Inherits BaseVoucherDataProvider
     Implements IVoucherDataProvider
+    ''' <summary>The first data row of the voucher grid (row 0 is the header).</summary>
+    Public ReadOnly Property StartRow As Integer = 1 Implements IVoucherDataProvider.StartRow
 
     Private Function GetQueryForFirstCrLedgerCombo(ByVal CurrencyID As Integer) As DataTable
 

@@ -9,6 +9,8 @@ Imports BELMEVEL.Transaction.Common
 Friend Class VoucherJournal
     Inherits BaseVoucherDataProvider
     Implements IVoucherDataProvider
+    ''' <summary>The first data row of the voucher grid (row 0 is the header).</summary>
+    Public ReadOnly Property StartRow As Integer = 1 Implements IVoucherDataProvider.StartRow
 
     Private nvc As Hashtable
     Private sAbbr As String

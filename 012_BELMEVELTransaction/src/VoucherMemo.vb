@@ -8,6 +8,8 @@ Imports BELMEVEL.Transaction.Common
 Friend Class VoucherMemo
     Inherits BaseVoucherDataProvider
     Implements IVoucherDataProvider
+    ''' <summary>The first data row of the voucher grid (row 0 is the header).</summary>
+    Public ReadOnly Property StartRow As Integer = 1 Implements IVoucherDataProvider.StartRow
 #Region "First ledger combo -  first row   -   debit"
     ''' <summary>
     ''' Only a Dr lookup is declared here, and unlike the contra and journal lookups it takes no

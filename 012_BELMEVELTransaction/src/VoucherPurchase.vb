@@ -9,6 +9,8 @@ Imports BELMEVEL.Transaction.Common
 Friend Class VoucherPurchase
     Inherits BaseVoucherDataProvider
     Implements IVoucherDataProvider
+    ''' <summary>The first data row of the voucher grid (row 0 is the header).</summary>
+    Public ReadOnly Property StartRow As Integer = 1 Implements IVoucherDataProvider.StartRow
 #Region "Properties"
 
     Public Function IsFirstEntryDr() As Boolean Implements IVoucherDataProvider.IsFirstEntryDr

@@ -9,6 +9,8 @@ Imports BELMEVEL.Transaction.Common
 Friend Class VoucherSales
     Inherits BaseVoucherDataProvider
     Implements IVoucherDataProvider
+    ''' <summary>The first data row of the voucher grid (row 0 is the header).</summary>
+    Public ReadOnly Property StartRow As Integer = 1 Implements IVoucherDataProvider.StartRow
     ''' <summary>
     ''' iRow and CurrencyID default to 0, the same as an explicit 0.
     ''' </summary>

@@ -31,6 +31,14 @@ Public Class frmExcisePymtRcptNew
 
     Private VDP As IVoucherDataProvider = Nothing
     Private colWidthIndexer As ArrayList
+    ''' <summary>Guess: the side the ledger's balance stands on; duty and party ledgers here are debit-natured.</summary>
+    Private Function GetLedgerType(ByVal ledgerID As Integer) As eLedgerType
+        Return eLedgerType.Debit
+    End Function
+
+    ''' <summary>Set by the designer: the side panel hides itself when not in use.</summary>
+    Private AutoHidePanel1 As Boolean
+
     ''' <summary>An amount of nothing.</summary>
     Private Const NIL As Decimal = 0
 

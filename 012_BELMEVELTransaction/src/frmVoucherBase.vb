@@ -289,6 +289,11 @@ Public Class frmVoucherBase
         End Try
     End Function
 
+    ''' <summary>Guess: the account book (voucher series) the screen posts to, as its id and screen know it.</summary>
+    Protected Function GetAccountBookInfoObject(ByVal accountBookID As Integer, ByVal formID As Integer, ByVal owner As Form) As AccountBook
+        Return New AccountBook With {.ID = accountBookID, .FormID = formID}
+    End Function
+
     ''' <summary>Add while a new voucher is entered, Edit once it has an id.</summary>
     Protected ReadOnly Property FormEditMode() As Editmode
         Get

@@ -19,6 +19,9 @@ Namespace Global.BELMEVEL.UI.Controls
         Public Property MinValueYear() As Integer
 
         ''' <summary>Set when the date was changed; the screen clears it once saved.</summary>
+        ''' <summary>The part of the books the date is entered for (stored), and the date the box treats as today.</summary>
+        Public Property AccSection() As AccountingSection
+        Public Property CurrentDate() As Date
         Public Property IsDirty() As Boolean
 
         Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
