@@ -2366,4 +2366,58 @@ Public Overrides Sub Delete() Implements IVoucher.Delete
 
     End Sub
 #End Region
+#Region " Manufacturing order voucher "
+    ''' <summary>
+    ''' The saved voucher with that id as the manufacturing order screen shows it: the header
+    ''' fields read from its Vouchers row (columns that are missing or empty stay unset).
+    ''' </summary>
+    Public Sub New(ByVal iVouchersID As Integer)
+        MyBase.New(Nothing, Nothing)
+        VoucherID = iVouchersID
+        Dim t As DataTable = TPLUSPLUS.DB.FillDataSet("SELECT * FROM Vouchers WHERE VouchersID = @VouchersID", New Dictionary(Of String, Object) From {{"@VouchersID", iVouchersID}}).Tables(0)
+        If t.Rows.Count = 0 Then Exit Sub
+        Dim r As DataRow = t.Rows(0)
+        Dim v = Function(name As String) As Object
+                    If Not t.Columns.Contains(name) OrElse IsDBNull(r(name)) Then Return Nothing
+                    Return r(name)
+                End Function
+        If v("VoucherNumber") IsNot Nothing Then VoucherNumber = CStr(v("VoucherNumber"))
+        If v("Narration") IsNot Nothing Then Narration = CStr(v("Narration"))
+        If v("VoucherDate") IsNot Nothing Then VouchersDate = CDate(v("VoucherDate"))
+        AttachmentName = CStr(v("AttachmentName"))
+        AttachmentDate = CStr(v("AttachmentDate"))
+        AttachmentId = CInt(v("AttachmentID"))
+        ReferenceNo = CStr(v("ReferenceNo"))
+        Quantity = CDec(v("Quantity"))
+        PRJid = CInt(v("ProjectID"))
+        StockItemName = CStr(v("StockItemName"))
+        BatchName = CStr(v("BatchName"))
+        ProcessTypeId = CInt(v("ProcessTypeID"))
+        ExpiryDays = CStr(v("ExpiryDays"))
+    End Sub
+
+    ''' <summary>The voucher's id (0 or less while new) and date as the order screen keeps them.</summary>
+    Public Property VoucherID As Integer
+    Public Property VouchersDate As Date
+    ''' <summary>Attachment of the voucher: id, file name and date.</summary>
+    Public Property AttachmentId As Integer
+    Public Property AttachmentName As String
+    Public Property AttachmentDate As String
+    ''' <summary>Order fields: reference, quantity, project, item made, batch, routing (process type) and expiry.</summary>
+    Public Property ReferenceNo As String
+    Public Property Quantity As Decimal
+    Public Property PRJid As Integer
+    Public Property StockItemName As String
+    Public Property BatchName As String
+    Public Property ProcessTypeId As Integer
+    Public Property ExpiryDays As String
+    ''' <summary>Screen state: a field of the voucher has had the focus.</summary>
+    Public Property GotFocusVal As Boolean
+
+    ''' <summary>An empty table with the columns of a voucher row (Vouchers), to fill for a save.</summary>
+    Public Function GetEmptyVoucherDetails() As DataTable
+        Return TPLUSPLUS.DB.FillDataSet("SELECT * FROM Vouchers WHERE 1 = 0").Tables(0)
+    End Function
+#End Region
+
 End Class

@@ -18,6 +18,8 @@ Partial Public Class frmManufacturingProcessOrder
     ' The order voucher on screen: its ID (-1 while new), type, and its audited/cancelled/
     ' memorized/optional state.
     Private mVoucherId As Integer = -1
+    ''' <summary>The order voucher on screen.</summary>
+    Private mVoucher As New Voucher
     Private mVoucherTypeId As Integer
     Private mVoucherTypeAbbr As String = String.Empty
     Private IsAuditted As Boolean
@@ -419,7 +421,7 @@ Partial Public Class frmManufacturingProcessOrder
 
                 Dim tmpVoucher As Voucher = New Voucher(iVouchersID)
 
-                .txtVoucherNo.Text = tmpVoucher.VoucherNo
+                .txtVoucherNo.Text = tmpVoucher.VoucherNumber
 
                 .Textboxattach1.Text = tmpVoucher.AttachmentName
                 .Textboxattach2.Text = tmpVoucher.AttachmentDate
