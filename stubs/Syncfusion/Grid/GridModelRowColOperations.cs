@@ -38,6 +38,8 @@ namespace Syncfusion.Windows.Forms.Grid
         }
 
         public bool IsHidden(int index) { return hidden.Contains(index); }
+        /// <summary>Hidden[i]: whether row (column) i is hidden.</summary>
+        public GridModelHideRowColsIndexer Hidden { get { return new GridModelHideRowColsIndexer(this); } }
         internal void SetHidden(int index, bool value) { if (value) hidden.Add(index); else hidden.Remove(index); model.OnChanged(); }
 
         /// <summary>Removes rows (columns) from..to and shifts the later ones up.</summary>

@@ -37,6 +37,10 @@ namespace Syncfusion.Windows.Forms.Grid
             get { return cellValue == null || cellValue is DBNull ? "" : Convert.ToString(cellValue); }
             set { CellValue = value; }
         }
+        /// <summary>Empties the cell's value.</summary>
+        public void ResetText() { CellValue = null; }
+        /// <summary>The cell's own style: the cell itself (Style.ReadOnly etc. set it).</summary>
+        public GridStyleInfo Style { get { return this; } }
         /// <summary>The text as shown: Format applied to a numeric or date value.</summary>
         public string FormattedText
         {
