@@ -46,6 +46,12 @@ Imports BELMEVEL
     ''' <summary>The batch's ID in BatchMaster.</summary>
     Public Property BatchID As Integer
     Public Property ExpirationDate As Date
+    Public Property GodownID As Integer
+    Public Property StockItemID As Integer
+    ''' <summary>Set on the batch allocations of a physical stock voucher.</summary>
+    Public Property IsPhysicalStock As Boolean
+    ''' <summary>True once the user deleted the allocation's row.</summary>
+    Public Property IsDeleted As Boolean
 
     ''' <summary>The batch's manufacturing date: MfdOn.</summary>
     Public Property ManufacturingDate As Date

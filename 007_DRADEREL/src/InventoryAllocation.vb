@@ -81,6 +81,10 @@ Imports BELMEVEL
     Public Property LedgerID As Integer
     ''' <summary>The BatchMaster row of the item's batch (physical stock worksheet).</summary>
     Public Property BatchMasterID As Integer
+    ''' <summary>Set on the allocations of a physical stock voucher (Nothing until the screen sets it).</summary>
+    Public Property IsPhysicalStock As Boolean?
+    ''' <summary>True once the user deleted the allocation's row.</summary>
+    Public Property IsDeleted As Boolean
     Public Property ReferenceID As Integer
     Public Property ReferenceAllocation As Integer
     Public Property AdditionalCost As Decimal

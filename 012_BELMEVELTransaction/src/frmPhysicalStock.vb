@@ -14,6 +14,13 @@ Public Class frmPhysicalStock
     Inherits BELMEVEL.Transaction.frmVoucherBase
     Implements ITransaction, BELMEVEL.IWindowID
 
+    ''' <summary>The current grid row as a data row (from 0; grid row rowIndex + 1); -1 when none is current.</summary>
+    Private ReadOnly Property rowIndex() As Integer
+        Get
+            Return grd.CurrentCell.RowIndex - 1
+        End Get
+    End Property
+
     '#Region "Constructors"
 
     Sub New(ByVal iVouchersID As Integer, ByVal bMemorizedDocument As Boolean, Optional ByVal MemorizeDate As Date = #12:00:00 AM#)
