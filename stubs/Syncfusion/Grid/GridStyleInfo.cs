@@ -41,6 +41,8 @@ namespace Syncfusion.Windows.Forms.Grid
         public void ResetText() { CellValue = null; }
         /// <summary>The cell's own style: the cell itself (Style.ReadOnly etc. set it).</summary>
         public GridStyleInfo Style { get { return this; } }
+        /// <summary>The text the cell shows: FormattedText.</summary>
+        public string DisplayText { get { return FormattedText; } }
         /// <summary>The text as shown: Format applied to a numeric or date value.</summary>
         public string FormattedText
         {
