@@ -16,6 +16,8 @@ Namespace Global.BELMEVEL.UI
         Public Property XDisplayMessage() As Boolean
         Public Property XIgnoreInvisibleColumns() As Boolean
         Public Property XMandatoryField() As String
+        ''' <summary>Which master list the combo looks up (a voucher screen's look-up kind; stored).</summary>
+        Public Property LookUpType() As Integer
 
         ''' <summary>Tab (forward True) or Shift+Tab, taken only while a handler is attached.</summary>
         Public Event ProcessTabKey(ByVal forward As Boolean)
