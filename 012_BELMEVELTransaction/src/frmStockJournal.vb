@@ -459,6 +459,11 @@ Partial Public Class frmStockJournal
     Private Function GetInventoryObject(ByVal iRow As Integer, ByVal GrdClass As GridExtensions.DataEntryGrid) As InventoryAllocation
         Return Nothing
     End Function
+    ''' <summary>The first item grid (grd1) when isGrid1, else the second (grd2).</summary>
+    Private Function GetGridFromIsGrid1(ByVal isGrid1 As Boolean) As GridExtensions.DataEntryGrid
+        Return If(isGrid1, grd1, grd2)
+    End Function
+
     Private Function GetItemRow(ByVal dRow As Integer, ByVal grd As GridExtensions.DataEntryGrid) As Integer
         Return 0
     End Function
