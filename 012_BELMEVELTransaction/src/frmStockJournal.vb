@@ -10,6 +10,12 @@ Partial Public Class frmStockJournal
     Inherits frmVoucherBase
     Implements ITransaction, BELMEVEL.IWindowID, ITrackFeatures
 
+    ' Texts the grids are filled with: a zero amount, the space between voucher type and number,
+    ' and the separator of the fields of a row's Hidden cell (allocation code, original code, ...).
+    Private Const CConst_String_Zero As String = "0"
+    Private Const CConst_Space As String = " "
+    Private Const Delimiter As Char = "|"c
+
 #Region " Variables & Constants "
 
     ''' <summary>
