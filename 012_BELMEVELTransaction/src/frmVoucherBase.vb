@@ -74,6 +74,10 @@ Public Class frmVoucherBase
     Protected ChequeDate As Date
     Protected AccountBookIDs As Integer() = New Integer() {0}
     Protected ShortcutKeys As New ArrayList
+    ''' <summary>True while the user is changing the entry (the screens set it as keys come in).</summary>
+    Protected IsEdited As Boolean
+    ''' <summary>True once the voucher on screen was changed and not yet saved.</summary>
+    Protected IsVoucherModified As Boolean
 
     ''' <summary>The voucher being entered.</summary>
     Protected Property Document() As DRADEREL.Voucher
@@ -111,6 +115,11 @@ Public Class frmVoucherBase
         End Get
     End Property
 #End Region
+
+    ''' <summary>Moves the cursor to the control (Enter on a header field goes on to the grid).</summary>
+    Protected Sub MoveCursor(ByVal target As Control)
+        If target IsNot Nothing AndAlso target.CanFocus Then target.Focus()
+    End Sub
 
     Public Sub New()
         MyBase.New()
