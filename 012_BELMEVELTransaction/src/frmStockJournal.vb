@@ -465,6 +465,15 @@ Partial Public Class frmStockJournal
     Private Function GetInventoryObject(ByVal iRow As Integer, ByVal GrdClass As GridExtensions.DataEntryGrid) As InventoryAllocation
         Return Nothing
     End Function
+    ''' <summary>
+    ''' Removes the rows fromRow to toRow (fromRow alone when toRow is not given) of grd1 (isGrid1)
+    ''' or grd2; the rows below move up.
+    ''' </summary>
+    Private Sub DeleteRows(ByVal isGrid1 As Boolean, ByVal fromRow As Integer, Optional ByVal toRow As Integer = -1)
+        If toRow < fromRow Then toRow = fromRow
+        GetGridFromIsGrid1(isGrid1).RemoveRows(fromRow, toRow)
+    End Sub
+
     ''' <summary>The first item grid (grd1) when isGrid1, else the second (grd2).</summary>
     Private Function GetGridFromIsGrid1(ByVal isGrid1 As Boolean) As GridExtensions.DataEntryGrid
         Return If(isGrid1, grd1, grd2)
