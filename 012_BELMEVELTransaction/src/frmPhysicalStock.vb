@@ -588,6 +588,11 @@ Public Class frmPhysicalStock
         End If
     End Sub
 
+    ''' <summary>Puts the cursor in the item grid.</summary>
+    Private Sub SetFocusToGrid()
+        grd.Focus()
+    End Sub
+
     Private Function GetProductRowIndex(ByVal rowIndex As Integer) As Integer
 
     End Function
