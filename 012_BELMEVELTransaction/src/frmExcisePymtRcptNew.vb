@@ -41,6 +41,8 @@ Public Class frmExcisePymtRcptNew
 
     ''' <summary>An amount of nothing.</summary>
     Private Const NIL As Decimal = 0
+    ''' <summary>The kind of voucher the screen enters.</summary>
+    Private VoucherType As VoucherTypes
 
     ''' <summary>Ledgers (ID, Name) under groups of the given group types.</summary>
     Private Function GetLedgerListByGroupType1(ByVal groupTypes As Integer()) As DataTable

@@ -61,8 +61,6 @@ Public Class frmVoucherBase
     Protected GroupList As String()
     Protected ListSP As String = String.Empty
     Protected ListSPParams As FilterParam()
-    ''' <summary>The kind of voucher the screen enters.</summary>
-    Protected VoucherType As VoucherTypes
     Protected SaveMasterTime As Boolean = True
     Protected PageSignature As String = String.Empty
     Protected IsChildForm As Boolean
