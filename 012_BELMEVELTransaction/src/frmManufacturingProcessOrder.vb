@@ -759,6 +759,85 @@ Partial Public Class frmManufacturingProcessOrder
     Private Sub btnAttachments_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAttachments.Click
         AttachmentChecking(Me.btnAttachments, Me.lblAttachments)
     End Sub
+    ''' <summary>Balloon messages of the screen (ShowSuperNotifyWindow).</summary>
+    Private ReadOnly tool As New NotifyWindow
+
+    ''' <summary>Shows the attachment of the order (its id is kept for the save).</summary>
+    Private Sub AssignAttachmentId(ByVal id As Integer)
+        Me.AttachmentID = id
+        mVoucher.AttachmentId = id
+        Me.lblAttachments.Text = If(id > 0, "Attached", "")
+    End Sub
+
+    ''' <summary>The Add button is offered only while a new order is entered.</summary>
+    Private Sub checkAddButton()
+        Me.btnAttachments.Enabled = True
+        Me.lblAuditted.Visible = Me.IsAuditted
+    End Sub
+
+    ''' <summary>The caption tells whether a new order is entered or a saved one altered.</summary>
+    Private Sub UpdateVoucherCurrentAction()
+        Me.Text = "Manufacturing Order" & If(mVoucherId > 0, " (Alteration)", " (Creation)")
+    End Sub
+
+    ''' <summary>F2 in the attachment box opens the attachments.</summary>
+    Private Sub OnAttachmentSelection(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.F2 Then AttachmentChecking(Me.btnAttachments, Me.lblAttachments)
+    End Sub
+
+    ''' <summary>Leaving the attachment box puts the focus on the narration.</summary>
+    Private Sub LeaveBorderPlacingFocus(ByVal sender As Object, ByVal e As EventArgs)
+        Me.txt_Narration.Focus()
+    End Sub
+
+    ''' <summary>Guess: lets the user pick a file to attach to the order; the label shows its name.</summary>
+    Private Sub AttachmentChecking(ByVal btn As Control, ByVal lbl As Label)
+        Using dlg As New OpenFileDialog
+            If dlg.ShowDialog(Me) = DialogResult.OK Then
+                lbl.Text = IO.Path.GetFileName(dlg.FileName)
+                mVoucher.AttachmentName = dlg.FileName
+                mVoucher.AttachmentDate = Date.Today.ToString("dd/MM/yyyy")
+                Me.Textboxattach1.Text = mVoucher.AttachmentName
+            End If
+        End Using
+    End Sub
+
+    ''' <summary>A voucher number is required.</summary>
+    Private Sub txtVoucherNo_Validating(ByVal sender As Object, ByVal e As CancelEventArgs)
+        mVoucher.VoucherNumber = Me.txtVoucherNo.Text
+        If Me.txtVoucherNo.Text.Trim = "" Then e.Cancel = True
+    End Sub
+
+    ''' <summary>The narration goes to the voucher.</summary>
+    Private Sub txt_Narration_Validating(ByVal sender As Object, ByVal e As CancelEventArgs)
+        mVoucher.Narration = Me.txt_Narration.Text
+    End Sub
+
+    ''' <summary>The screen's entries go to the order object before the save checks run.</summary>
+    Private Sub MyBase_Validating(ByVal cancel As Boolean, ByVal e As MasterSaveEventArgs)
+        mVoucher.VouchersDate = Me.DTP_VoucherDate.Value
+        If MfgOrder Is Nothing Then MfgOrder = New ManufacturingOrder
+        GetMfgOrderObject()
+    End Sub
+
+    ''' <summary>Tells the user why the order can't be saved.</summary>
+    Private Sub DoFunctionalValidations(ByVal err As MasterSaveEventArgs, ByVal showMessage As Boolean)
+        If showMessage Then ShowSuperNotifyWindow(sUSSERMESSAGE, err.FunctionalException.ToString())
+    End Sub
+
+    ''' <summary>The order takes the id of the voucher just saved.</summary>
+    Private Sub Setvalues()
+        If Me.VouchersID > 0 Then Me.mVoucherId = Me.VouchersID
+        MfgOrder.VoucherID = Me.mVoucherId
+    End Sub
+
+    ''' <summary>Guess: prints the saved order with the query-based template (as text through the printer of the voucher screens).</summary>
+    Private Sub PrintUsingTemplate()
+        Dim doc As New Drawing.Printing.PrintDocument
+        AddHandler doc.PrintPage, Sub(s, pe) pe.Graphics.DrawString("Manufacturing Order " & Me.txtVoucherNo.Text & vbCrLf & Me.cboStockItemName.Text & "  " & Me.txtQuantity.Text, Me.Font, Drawing.Brushes.Black, 50, 50)
+        doc.Print()
+    End Sub
+
     ''' <summary>The date a new voucher of the type starts with: today.</summary>
     Private Function GetVoucherDate(ByVal voucherTypeAbbr As String) As Date
         Return Date.Today

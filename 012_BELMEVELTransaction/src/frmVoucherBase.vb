@@ -301,6 +301,35 @@ Public Class frmVoucherBase
         Return New AccountBook With {.ID = accountBookID, .FormID = formID}
     End Function
 
+    ''' <summary>The attachment chosen on the screen (0 when none).</summary>
+    Protected AttachmentID As Integer
+
+    ''' <summary>Hands the attachment chosen on the screen to the voucher being saved.</summary>
+    Protected Sub SetAttachmentIDOnVoucher()
+        If Document IsNot Nothing Then Document.AttachmentId = AttachmentID
+    End Sub
+
+    ''' <summary>
+    ''' Writes the voucher's master row (type, date, the number in numberColumn of the row the
+    ''' screen filled, when it has one) and reports the save (OnMasterSave) with the new id.
+    ''' </summary>
+    Protected Sub SaveMaster(ByVal numberColumn As String, ByVal dt As DataTable)
+        Dim number As String = Nothing
+        If dt IsNot Nothing AndAlso dt.Rows.Count > 0 AndAlso dt.Columns.Contains(numberColumn) Then number = CStr(dt.Rows(0)(numberColumn) & "")
+        BeginTrans()
+        Try
+            If Not InsertVoucherMaster(VoucherTypeID, StartDateTime, 0, , number) Then
+                RollbackTrans()
+                Exit Sub
+            End If
+            CommitTrans()
+        Catch
+            RollbackTrans()
+            Throw
+        End Try
+        OnMasterSave(New MasterSaveEventArgs With {.VouchersID = VouchersID, .Success = True})
+    End Sub
+
     ''' <summary>Add while a new voucher is entered, Edit once it has an id.</summary>
     Protected ReadOnly Property FormEditMode() As Editmode
         Get
