@@ -81,7 +81,7 @@ Partial Public Class frmManufacturingProcessOrder
 
 #Region "Properties"
 
-    Private ReadOnly Property StockItemParam() As CommonClass.StockItemParameters
+    Private ReadOnly Property StockItemParam(ByVal voucherTypeID As Integer) As CommonClass.StockItemParameters
         Get
         End Get
     End Property

@@ -98,6 +98,10 @@ Public Module CommonClass
         Dim CommissionMaximumAmount As Decimal
         Dim PartNumber As String
         Dim Description As String
+        ''' <summary>For an order voucher type: the stock item class(es) of the items it makes (one id, or ids joined by commas) and how they are used.</summary>
+        Dim ParentId As Integer
+        Dim ParentIds As String
+        Dim UsageId As Integer
 
     End Structure
 
