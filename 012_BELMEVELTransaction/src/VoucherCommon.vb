@@ -8,6 +8,24 @@ Namespace Global.BELMEVEL.Common
         Public Const sCredit As String = "Cr"
         Public Const sDebit As String = "Dr"
 
+        ''' <summary>Whether the screens repaint at once after a change (off while loading in bulk).</summary>
+        Public RENDER As Boolean = True
+
+        ''' <summary>An amount in the company's currency format (two decimals, grouped).</summary>
+        Public Function CurrencyFormat(ByVal amount As Object) As String
+            Return CDec(If(amount Is Nothing OrElse IsDBNull(amount), 0D, amount)).ToString("#,##0.00")
+        End Function
+
+        ''' <summary>Writes what the user did on a screen to the application log.</summary>
+        Public Sub Log(ByVal screen As String, ByVal action As String, ByVal success As Boolean)
+            Trace.WriteLine(Date.Now.ToString("s") & " " & screen & ": " & action & If(success, "", " (failed)"))
+        End Sub
+
+        ''' <summary>Tells the user the voucher of that kind and number was saved.</summary>
+        Public Sub ISavedVoucherHelper(ByVal voucherType As BELMEVEL.Transaction.ENUM_VOUCHER_TYPES, ByVal voucherNo As Object)
+            Log(voucherType.ToString(), "Saved " & CStr(voucherNo), True)
+        End Sub
+
         ''' <summary>The last day of next year: the filter date that leaves nothing out.</summary>
         Public ReadOnly Property LAST_DAY_NEXT_YEAR() As Date
             Get

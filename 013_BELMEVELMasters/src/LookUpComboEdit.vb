@@ -37,6 +37,45 @@ Namespace Global.BELMEVEL.UI
             End Get
         End Property
 
+        ''' <summary>
+        ''' Fills the list from a table: the first column is each row's value, displayMember its
+        ''' text; the row whose text is defaultText is selected.
+        ''' </summary>
+        Public Overloads Sub Fill(ByVal source As Object, ByVal displayMember As String, ByVal defaultText As String)
+            Dim dt As DataTable = TryCast(source, DataTable)
+            If dt Is Nothing OrElse dt.Columns.Count = 0 Then Exit Sub
+            Populate(dt, displayMember, dt.Columns(0).ColumnName)
+            If String.IsNullOrEmpty(defaultText) Then Exit Sub
+            For Each r As DataRow In dt.Rows
+                If CStr(r(displayMember) & "") = defaultText Then
+                    Value = r(0)
+                    Exit For
+                End If
+            Next
+        End Sub
+
+        ''' <summary>Whether the list offers a new-record entry (stored).</summary>
+        Public Property AddNewRecord() As Boolean
+
+        ''' <summary>The user is choosing in the combo (it has the focus with its list open).</summary>
+        Public ReadOnly Property IsInEditMode() As Boolean
+            Get
+                Return Focused AndAlso DroppedDown
+            End Get
+        End Property
+
+        ''' <summary>The list of the combo (its Items).</summary>
+        Public ReadOnly Property List() As LookUpComboEdit
+            Get
+                Return Me
+            End Get
+        End Property
+
+        ''' <summary>Opens the drop-down list.</summary>
+        Public Sub ExpandDropDown()
+            DroppedDown = True
+        End Sub
+
         ''' <summary>The text row rowHandle of the list shows ("" for no row).</summary>
         Public Function GetDescription(ByVal rowHandle As Integer) As String
             If rowHandle < 0 OrElse rowHandle >= Items.Count Then Return ""

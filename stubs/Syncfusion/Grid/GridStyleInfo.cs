@@ -67,6 +67,8 @@ namespace Syncfusion.Windows.Forms.Grid
         /// display format, fore/back colour as OLE colour numbers, column width, right-to-left,
         /// validated mark, and the ledger id / amount the cell stands for.</summary>
         public int CellVDF { get; set; }
+        /// <summary>How the cell is drawn (stored).</summary>
+        public GridCellAppearance CellAppearance { get; set; }
         public int CellFGC { get; set; }
         public int CellBKC { get; set; }
         public int ColWidth { get; set; }
