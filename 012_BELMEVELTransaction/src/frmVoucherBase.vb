@@ -301,6 +301,17 @@ Public Class frmVoucherBase
         Return New AccountBook With {.ID = accountBookID, .FormID = formID}
     End Function
 
+    ''' <summary>The look of the screen (font and colours the designers set).</summary>
+    Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
+    ''' <summary>The shortcut key manager of the screen and whether its shortcuts are on (stored).</summary>
+    Public Property ShortcutKeyManager1 As Object
+    Public Property ShortcutsEnabled As Boolean = True
+
+    ''' <summary>The company's features changed: the screen shows or hides what depends on them (refreshes itself).</summary>
+    Public Overridable Sub FeaturesChanged()
+        Me.Refresh()
+    End Sub
+
     ''' <summary>The attachment chosen on the screen (0 when none).</summary>
     Protected AttachmentID As Integer
 

@@ -15,5 +15,8 @@ namespace GridExtensions
         public bool AllowPrintRowRange { get; set; }
         public bool AutoScroll { get; set; }
         public bool PrintWithBestFit { get; set; }
+        /// <summary>How cell values and row heights are given (stored).</summary>
+        public Syncfusion.Styles.AppearanceValueType CellValueType { get; set; }
+        public Syncfusion.Windows.Forms.Grid.GridSizeType RowHeightType { get; set; }
     }
 }

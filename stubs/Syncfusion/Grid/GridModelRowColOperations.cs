@@ -20,6 +20,11 @@ namespace Syncfusion.Windows.Forms.Grid
             get { return rows ? model.RowCount : model.ColCount; }
             set { if (rows) model.RowCount = value; else model.ColCount = value; }
         }
+        /// <summary>Sets the sizes (widths or heights) of rows (columns) 0, 1, 2... in order.</summary>
+        public int[] Size
+        {
+            set { if (value == null) return; GridModelRowColSizes s = rows ? model.RowHeights : model.ColWidths; for (int i = 0; i < value.Length; i++) s[i] = value[i]; }
+        }
         public int HeaderCount { get; set; }
         public int FrozenCount { get; set; }
         public int FrozenCols { get { return FrozenCount; } set { FrozenCount = value; } }

@@ -17,5 +17,8 @@ namespace Syncfusion.Windows.Forms.Tools
         public bool ContinuesMarquee { get; set; }
         public bool ResetOnEmptyImageOrText { get; set; }
         public Border3DSide BorderSides { get; set; }
+        /// <summary>Where the label stands against its control, and its background style (stored).</summary>
+        public AutoLabelLayoutStyle LayoutStyle { get; set; }
+        public AutoLabelBackgroundStyle BackgroundStyle { get; } = new AutoLabelBackgroundStyle();
     }
 }
