@@ -29,6 +29,19 @@ Public Class frmCommissionJournal
     ' no-entry case; IsModified tells unsaved changes.
     Private activeGrid As Control
     Private _DetailLoaded As Boolean
+    ''' <summary>The screen's window id.</summary>
+    Private Const frmWindowID As String = "frmCommissionJournal"
+
+    ''' <summary>A new voucher starts with no grid row changed.</summary>
+    Private Sub ResetEventArgs()
+        _RowChanged = False
+    End Sub
+
+    ''' <summary>A ledger combo's choice changed: the label beside it shows the ledger's current balance.</summary>
+    Private Sub OnSelectedValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If sender Is cboExpenseLedger Then SetCurBalanceOfLedgerCombo(CInt(cboExpenseLedger.SelectedValue), lblDrLedgerCurrentBalance)
+        If sender Is cboAgentName Then SetCurBalanceOfLedgerCombo(CInt(cboAgentName.SelectedValue), lblAgentCurrentBalance)
+    End Sub
     Private _IsFirstTime As Boolean = True
     Private _RowChanged As Boolean
     Private _FillActive As Boolean = True
