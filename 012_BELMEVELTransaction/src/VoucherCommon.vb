@@ -8,6 +8,16 @@ Namespace Global.BELMEVEL.Common
         Public Const sCredit As String = "Cr"
         Public Const sDebit As String = "Dr"
 
+        ''' <summary>The ledgers as the combos list them (the first column is the id; LedgerName the text).</summary>
+        Public Function LedgerC() As DataTable
+            Return New DBMisc().GetDataTableSQL("SELECT * FROM Ledger ORDER BY LedgerName")
+        End Function
+
+        ''' <summary>The currencies as the combos list them (the first column is the id; CCYISOCode the code).</summary>
+        Public Function Currency() As DataTable
+            Return GetLookupCurrency()
+        End Function
+
         ''' <summary>Whether the screens repaint at once after a change (off while loading in bulk).</summary>
         Public RENDER As Boolean = True
 

@@ -32,6 +32,28 @@ Public Class frmCommissionJournal
     ''' <summary>The screen's window id.</summary>
     Private Const frmWindowID As String = "frmCommissionJournal"
 
+    ''' <summary>The commission journal vouchers saved so far, by number (for the next number).</summary>
+    Private ReadOnly Property LedgerPostings() As List(Of LedgerPosting)
+        Get
+            Dim l As New List(Of LedgerPosting)
+            Dim dt As DataTable = New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT VoucherNumber FROM Vouchers WHERE VoucherTypesID = @p0", VoucherTypeID)
+            If dt IsNot Nothing Then
+                For Each r As DataRow In dt.Rows
+                    If IsNumeric(r(0)) Then l.Add(New LedgerPosting With {.VoucherNo = CInt(r(0))})
+                Next
+            End If
+            If l.Count = 0 Then l.Add(New LedgerPosting)
+            Return l
+        End Get
+    End Property
+
+    ''' <summary>Guess: the ledgers commission is booked to (expense ledgers), as the expense combo lists them.</summary>
+    Private ReadOnly Property ExpenseLedgers() As DataTable
+        Get
+            Return Common.LedgerC()
+        End Get
+    End Property
+
     ''' <summary>A new voucher starts with no grid row changed.</summary>
     Private Sub ResetEventArgs()
         _RowChanged = False
@@ -219,7 +241,7 @@ Public Class frmCommissionJournal
                 ' If User presses, Escape button after VchNo like 5, then use 5 again instead of using SQL's max. 
                 ' In short, if user types a no and press escape, then look for that no again, else go for MAX.
                 Dim sTempVoucherNo As Integer = (From o In LedgerPostings Select o.VoucherNo).Max
-                Dim IVoucherNo As Integer = CInt(MyBase.IVoucher.VoucherNo)
+                Dim IVoucherNo As Integer = CInt(MyBase.IVoucher.VoucherNumber)
                 MyBase.IVoucher = GetObject("Commission Journal")
             End If
         End If
@@ -473,7 +495,7 @@ Public Class frmCommissionJournal
         Common.Log("Receipt", "Added", True)
 
         MyBase.ISavedVoucher(voucher.ID)
-        Common.ISavedVoucherHelper(ENUM_VOUCHER_TYPES.CommissionJournal, voucher.VoucherNo)
+        Common.ISavedVoucherHelper(ENUM_VOUCHER_TYPES.CommissionJournal, voucher.VoucherNumber)
 
     End Sub
 #End Region
