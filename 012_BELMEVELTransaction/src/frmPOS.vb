@@ -126,7 +126,7 @@ Partial Public Class frmPOS
     End Function
     Private Sub BeforeLoad(ByVal VoucherDate As Date)
         'Get all the table object from cache
-        If Globals.POS_ShowItems = "YES" Then
+        If DRADEREL.Globals.POS_ShowItems = "YES" Then
             pnlQuickAccessButtons.Show()
         Else
             pnlQuickAccessButtons.Hide()
@@ -135,7 +135,7 @@ Partial Public Class frmPOS
         ' Set this before the cache calls below, because the FillLedger factory reads the
         ' voucher_date field, not the parameter.
         voucher_date = VoucherDate
-        internalMemoryCache.GetOrAddExisting(CacheKeys.GetStockItemClosing.ToString, Function() (BL.Inventory.frmStockItem.GetStockItemClosing(VoucherDate, 0, , Globals.IsOpeningAllowedAfterTransactions())))
+        internalMemoryCache.GetOrAddExisting(CacheKeys.GetStockItemClosing.ToString, Function() (BL.Inventory.frmStockItem.GetStockItemClosing(VoucherDate, 0, , DRADEREL.Globals.IsOpeningAllowedAfterTransactions())))
         ' Uses the same GetStockItemClosing key as the line above, so both calls share one
         ' cache entry.
         dtItemName = internalMemoryCache.GetOrAddExisting(CacheKeys.GetStockItemClosing.ToString, Function() (BL.Inventory.frmStockItem.GetStockItemClosing(VoucherDate)))
@@ -180,7 +180,7 @@ Partial Public Class frmPOS
                         ' Math.Abs makes a negative (return) amount give a positive tax base.
                         ' The amount is rounded to CurrencyRoundOffNumber before the
                         ' percentage is applied.
-                        dItemAmount = Math.Abs(Decimal.Round(AAOfItem.Amount, Globals.CurrencyRoundOffNumber))
+                        dItemAmount = Math.Abs(Decimal.Round(AAOfItem.Amount, DRADEREL.Globals.CurrencyRoundOffNumber))
                         Select Case AAOfTaxLedger.InterestType
 
                             Case TypeOfCalculation.AdditionalExcise
@@ -215,7 +215,7 @@ Partial Public Class frmPOS
                                 ' The rate is read from the sub-ledger's ClosingBalance as a
                                 ' percentage.
                                 dTaxPercent = sublayer1.ClosingBalance
-                                AAOfTaxLedger.Amount = Decimal.Round(dItemAmount * (dTaxPercent / 100), Globals.CurrencyRoundOffNumber)
+                                AAOfTaxLedger.Amount = Decimal.Round(dItemAmount * (dTaxPercent / 100), DRADEREL.Globals.CurrencyRoundOffNumber)
                                 ' TaxAmount is added to and never reset here, so running this
                                 ' again adds the tax a second time. The ledger's Amount is
                                 ' overwritten on each pass and keeps the last share computed.
@@ -369,11 +369,11 @@ Partial Public Class frmPOS
         Dim POS_ShowItems_As_String As String = CStr(UserTrackFeatures.ReadSetting(eFeaturesMenuPOS.POS_ShowItems, ""))
         Dim new_POS_ShowItems As String = CStr(IIf(POS_ShowItems_As_String = "Disable QA Buttons", "NO", "YES"))
         ' As value was changed, save it in DB
-        If new_POS_ShowItems <> Globals.POS_ShowItems Then
-            Globals.POS_ShowItems = CStr(IIf(POS_ShowItems_As_String = "Disable QA Buttons", "NO", "YES"))
+        If new_POS_ShowItems <> DRADEREL.Globals.POS_ShowItems Then
+            DRADEREL.Globals.POS_ShowItems = CStr(IIf(POS_ShowItems_As_String = "Disable QA Buttons", "NO", "YES"))
             UserTrackFeatures.UpdateVal(eFeaturesMenuPOS.POS_ShowItems, POS_ShowItems_As_String)
         End If
-        If Globals.POS_ShowItems = "YES" Then
+        If DRADEREL.Globals.POS_ShowItems = "YES" Then
             pnlQuickAccessButtons.Show()
         Else
             pnlQuickAccessButtons.Hide()
