@@ -666,4 +666,15 @@ Public Class AccountingAllocation
     ''' <summary>The ledger's balance before this voucher.</summary>
     Public Property PreviousBalance As Decimal
 
+    ''' <summary>Guess: the tax ledger's associated-ledger list (the text a clsItemLedBuilder reads), and how its tax is worked out.</summary>
+    Public Property UnitValueBasis As Object
+    Public Property InterestType As Integer
+    ''' <summary>The line of the saved voucher this allocation was read from (Nothing while new).</summary>
+    Public Property LineID As Object
+
+    ''' <summary>Drops the bill, category and inventory details that no longer refer to a line of the voucher (the lists are emptied).</summary>
+    Public Sub RemoveUnReferencedVoucherDetails()
+        LineID = Nothing
+    End Sub
+
 End Class

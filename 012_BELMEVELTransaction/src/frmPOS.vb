@@ -31,6 +31,10 @@ Partial Public Class frmPOS
     Private Enum CacheKeys : [FillPartyList] : [GetStockItemClosing] : [FillLedger] : [FillTaxLedger] : End Enum
     Private colWidthIndexer As System.Collections.ArrayList
     Private dtItemName As DataTable
+    ''' <summary>The date and id of the voucher on screen as the look-ups and saves take them, and whether the screen is loading.</summary>
+    Private voucher_date As Date
+    Private voucher_id As Integer
+    Private isLoading As Boolean
     Private iStartRow As Integer
     Private dtLedgerName As DataTable
     Private ItemID As Integer
