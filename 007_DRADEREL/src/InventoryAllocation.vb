@@ -12,6 +12,8 @@ Imports BELMEVEL
     Public Property ActualRate As String Implements IInventoryAllocation.ActualRate
     Public Property AdditionalAmount As Decimal Implements IInventoryAllocation.AdditionalAmount
     Public Property Amount As Decimal Implements IInventoryAllocation.Amount
+    ''' <summary>The tax worked out on the line's amount.</summary>
+    Public Property TaxAmount As Decimal
     Public Property Discount As Decimal Implements IInventoryAllocation.Discount
     Public Property IsDeemedPositive As Boolean Implements IInventoryAllocation.IsDeemedPositive
     Public Property MRPRate As Decimal Implements IInventoryAllocation.MRPRate

@@ -35,6 +35,25 @@ Partial Public Class frmPOS
     Private voucher_date As Date
     Private voucher_id As Integer
     Private isLoading As Boolean
+
+    ''' <summary>The date of the voucher on screen.</summary>
+    Private ReadOnly Property VoucherDate() As Date
+        Get
+            Return dtp_VoucherDate.Value
+        End Get
+    End Property
+
+    ''' <summary>The id of the voucher on screen (0 while new).</summary>
+    Private ReadOnly Property VoucherId() As Integer
+        Get
+            Return VouchersID
+        End Get
+    End Property
+
+    ''' <summary>An amount as the tender labels show it (two decimals, grouped).</summary>
+    Private Function ShowMoney(ByVal amount As Decimal) As String
+        Return amount.ToString("#,##0.00")
+    End Function
     Private iStartRow As Integer
     Private dtLedgerName As DataTable
     Private ItemID As Integer

@@ -13,6 +13,9 @@ namespace Syncfusion.Windows.Forms.Grid
 
         public int Index { get; internal set; }
 
+        /// <summary>Whether the row (column) is hidden (the same as Hidden).</summary>
+        public bool IsHidden { get { return Hidden; } }
+
         public bool Hidden
         {
             get { return (row ? model.Rows : model.Cols).IsHidden(Index); }
