@@ -36,6 +36,11 @@ Partial Public Class frmPOS
     Private voucher_id As Integer
     Private isLoading As Boolean
 
+    ''' <summary>Readies the voucher for its save: it keeps the id of the voucher on screen.</summary>
+    Private Sub BeforeSaveVoucher(ByVal iVouchersID As Integer)
+        voucher_id = iVouchersID
+    End Sub
+
     ''' <summary>The date of the voucher on screen.</summary>
     Private ReadOnly Property VoucherDate() As Date
         Get

@@ -125,6 +125,17 @@ Public Class frmVoucherBase
         If target IsNot Nothing AndAlso target.CanFocus Then target.Focus()
     End Sub
 
+    ''' <summary>A voucher screen for the voucher type (by id).</summary>
+    Public Sub New(ByVal iVoucherTypeID As Integer)
+        Me.New()
+        VoucherTypeID = iVoucherTypeID
+    End Sub
+
+    ''' <summary>A voucher screen for the voucher type (by abbreviation and id).</summary>
+    Public Sub New(ByVal sVoucherTypeAbbr As String, ByVal iVoucherTypeID As Integer)
+        Me.New(iVoucherTypeID)
+    End Sub
+
     Public Sub New()
         MyBase.New()
         pnlButtons = New FlowLayoutPanel With {.Name = "pnlButtons", .Dock = DockStyle.Bottom, .Height = 30, .FlowDirection = FlowDirection.RightToLeft}
