@@ -16,4 +16,10 @@ Public Class POSInvoice
             mPOSCustomer = value
         End Set
     End Property
+    ''' <summary>The invoice's accounting allocations as the POS screen reads them (the same collection as LIST_ACCOUNTINGALLOCATIONS).</summary>
+    Public ReadOnly Property AccountingAllocations() As AccountingAllocations
+        Get
+            Return TryCast(LIST_ACCOUNTINGALLOCATIONS, AccountingAllocations)
+        End Get
+    End Property
 End Class

@@ -32,6 +32,8 @@ Partial Public Class frmPOS
     Private colWidthIndexer As System.Collections.ArrayList
     Private dtItemName As DataTable
     ''' <summary>The date and id of the voucher on screen as the look-ups and saves take them, and whether the screen is loading.</summary>
+    ''' <summary>The POS invoice on screen.</summary>
+    Private voucher As New DRADEREL.POSInvoice
     Private voucher_date As Date
     Private voucher_id As Integer
     Private isLoading As Boolean
