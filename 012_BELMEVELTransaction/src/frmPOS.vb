@@ -38,6 +38,54 @@ Partial Public Class frmPOS
     Private voucher_id As Integer
     Private isLoading As Boolean
 
+    ''' <summary>Guess: labels of the base currency and the tax ledger detail panel the screen shows (not placed by the designer).</summary>
+    Private lbl_Base_Val As New Label
+    Private lbl_Base_val_count As New Label
+    Private LedgerDetail As New Panel
+
+    ''' <summary>Shows the base currency's short form (symbol) in the label.</summary>
+    Private Sub SetBaseCurrencyShortFormEx(ByVal lbl As Label)
+        lbl.Text = Globalization.CultureInfo.CurrentCulture.NumberFormat.CurrencySymbol
+    End Sub
+
+    ''' <summary>The item and ledger grids get their header rows and column counts.</summary>
+    Private Sub ResuabableGridLayout()
+        grd.Rows.HeaderCount = 0
+        grd1.Rows.HeaderCount = 0
+    End Sub
+
+    ''' <summary>Fills the tax ledger row's details (rate and side) as any ledger row's.</summary>
+    Private Sub FillTaxLedgerDetails(ByVal rowIndex As Integer)
+        FillLedgerDetails(rowIndex)
+    End Sub
+
+    ''' <summary>Whether a ledger of that name exists under groups of the type.</summary>
+    Private Function LineName_Local(ByVal ledgerName As String, ByVal groupType As LedgerGroupType) As Boolean
+        Dim dt As DataTable = New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT l.LedgerName FROM Ledger l INNER JOIN Groups g ON g.ID = l.GroupID WHERE l.LedgerName = @p0 AND g.GroupType = @p1", ledgerName, CInt(groupType))
+        Return dt IsNot Nothing AndAlso dt.Rows.Count > 0
+    End Function
+
+    ''' <summary>Guess: the name of the ledger a voucher master code stands for (NTS: not specified tax, STS: sales tax).</summary>
+    Private Function VoucherMaster(ByVal code As String) As String
+        Select Case code
+            Case "NTS" : Return NOTSPECIFIED
+            Case "STS" : Return "Sales Tax"
+        End Select
+        Return code
+    End Function
+
+    ''' <summary>Guess: the ledger type (normal 0, bill-wise 1) of the tax kind's ledgers, as set for the company.</summary>
+    Private Function LedgerType(ByVal taxKind As String) As Integer
+        Dim dt As DataTable = New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT LedgerType FROM Ledger WHERE LedgerName = @p0", taxKind)
+        If dt Is Nothing OrElse dt.Rows.Count = 0 OrElse IsDBNull(dt.Rows(0)(0)) Then Return 0
+        Return CInt(dt.Rows(0)(0))
+    End Function
+
+    ''' <summary>Creates a ledger of the name and type (normal or bill-wise) under Duties and Taxes.</summary>
+    Private Sub CreateLedger_Local(ByVal ledgerName As String, ByVal ledType As Integer)
+        Call New Global.BELMEVEL.DBMisc().ExecSQLQuery("INSERT INTO Ledger (LedgerName, LedgerType, GroupID) SELECT @p0, @p1, ID FROM Groups WHERE GroupType = @p2", ledgerName, ledType, CInt(LedgerGroupType.Duties_Taxes))
+    End Sub
+
     ''' <summary>Readies the voucher for its save: it keeps the id of the voucher on screen.</summary>
     Private Sub BeforeSaveVoucher(ByVal iVouchersID As Integer)
         voucher_id = iVouchersID
