@@ -82,4 +82,14 @@ Public Class AccountingAllocations
         Return GetSQLString()
     End Function
 
+    ''' <summary>The total of the allocations' amounts.</summary>
+    Public ReadOnly Property StandardTotalAmount() As Decimal
+        Get
+            Dim t As Decimal = 0
+            For Each a As IAccountingAllocation In Items
+                t += a.Amount
+            Next
+            Return t
+        End Get
+    End Property
 End Class

@@ -114,14 +114,4 @@ Imports System.ComponentModel
 
 #End Region
 
-    ''' <summary>The total of the allocations' amounts.</summary>
-    Public ReadOnly Property StandardTotalAmount() As Decimal
-        Get
-            Dim t As Decimal = 0
-            For Each a As IAccountingAllocation In Items
-                t += a.Amount
-            Next
-            Return t
-        End Get
-    End Property
 End Class
