@@ -190,7 +190,7 @@ Partial Public Class frmPOS
     ''' </summary>
     Private Function SetWeekDay() As String
         Dim dDate As DateTime
-        If dtp_VoucherDate.Value Is Nothing Then
+        If dtp_VoucherDate.Value = Nothing Then
             Return ""
         End If
         If CDate(dtp_VoucherDate.Text) = CDate("01-jan-1900") Then
@@ -254,7 +254,7 @@ Partial Public Class frmPOS
                     AAOfTaxLedger = GetTaxLedgerObject(TaxLedgerRow.MGRID)
                     AAOfItem = GetInventoryObject(ItemRows.MGRID)
                     ' Searching RefLedID into associatedLedger
-                    For Each sublayer1 In CType(If(CType(IIf(TypeOf AAOfTaxLedger.UnitValueBasis Is String, New clsItemLedBuilder(CStr(IIf(TypeOf AAOfTaxLedger.UnitValueBasis Is String, AAOfTaxLedger.UnitValueBasis, Nothing))), Nothing), clsItemLedBuilder).AssociatedLedger Is Nothing, Nothing, New clsItemLedBuilder(CStr(IIf(TypeOf AAOfTaxLedger.UnitValueBasis Is String, AAOfTaxLedger.UnitValueBasis, Nothing))).AssociatedLedger.Item(CInt(IIf(TypeOf AAOfItem.LedgerID Is Integer, AAOfItem.LedgerID, Nothing))).SubLayer1), System.Collections.ObjectModel.ReadOnlyCollection(Of clsLedgerItem))
+                    For Each sublayer1 In CType(If(CType(IIf(TypeOf AAOfTaxLedger.UnitValueBasis Is String, New clsItemLedBuilder(CStr(IIf(TypeOf AAOfTaxLedger.UnitValueBasis Is String, AAOfTaxLedger.UnitValueBasis, Nothing))), Nothing), clsItemLedBuilder).AssociatedLedger Is Nothing, Nothing, New clsItemLedBuilder(CStr(IIf(TypeOf AAOfTaxLedger.UnitValueBasis Is String, AAOfTaxLedger.UnitValueBasis, Nothing))).AssociatedLedger.Item(CInt(IIf(TypeOf CObj(AAOfItem.LedgerID) Is Integer, AAOfItem.LedgerID, Nothing))).SubLayer1), System.Collections.ObjectModel.ReadOnlyCollection(Of clsLedgerItem))
                         ' Math.Abs makes a negative (return) amount give a positive tax base.
                         ' The amount is rounded to CurrencyRoundOffNumber before the
                         ' percentage is applied.
@@ -797,8 +797,8 @@ Partial Public Class frmPOS
         isLoading = True
 
         ' Initialize grid
-        grd = GridExtensions.GridFactory.GetInstance(frmPOS, "POSCash")
-        grd1 = GridExtensions.GridFactory.GetInstance(frmPOS, "POSCashLedger")
+        grd = GridExtensions.GridFactory.GetInstance(Me, "POSCash")
+        grd1 = GridExtensions.GridFactory.GetInstance(Me, "POSCashLedger")
 
         SetBaseCurrencyShortFormEx(lbl_Base_Val)
         SetBaseCurrencyShortFormEx(lbl_Base_val_count)
