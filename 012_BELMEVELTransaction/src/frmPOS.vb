@@ -86,6 +86,15 @@ Partial Public Class frmPOS
         Call New Global.BELMEVEL.DBMisc().ExecSQLQuery("INSERT INTO Ledger (LedgerName, LedgerType, GroupID) SELECT @p0, @p1, ID FROM Groups WHERE GroupType = @p2", ledgerName, ledType, CInt(LedgerGroupType.Duties_Taxes))
     End Sub
 
+    ''' <summary>
+    ''' Guess: the item line without batch lines gets one default batch line with the whole
+    ''' quantity and amount ("Primary Batch"); a line that has batch lines keeps them.
+    ''' </summary>
+    Private Sub FillDefaultBatchAllocationsList(ByVal IA As InventoryAllocation)
+        If IA Is Nothing OrElse IA.BatchAllocations.Count > 0 Then Exit Sub
+        IA.BatchAllocations.Add(New BatchAllocation With {.BatchName = "Primary Batch", .Quantity = IA.Quantity, .Amount = IA.Amount})
+    End Sub
+
     ''' <summary>Readies the voucher for its save: it keeps the id of the voucher on screen.</summary>
     Private Sub BeforeSaveVoucher(ByVal iVouchersID As Integer)
         voucher_id = iVouchersID
