@@ -27,4 +27,11 @@ Public Class CommissionJournal
             mCommissionBookedForexAmount = value
         End Set
     End Property
+    ''' <summary>The journal's extended part: the sales vouchers commission is booked on.</summary>
+    Public ReadOnly Property Extended() As CommissionJournal
+        Get
+            Return Me
+        End Get
+    End Property
+    Public ReadOnly Property CommissionSalesVouchersAllocations() As New CommissionSalesVouchersAllocations
 End Class

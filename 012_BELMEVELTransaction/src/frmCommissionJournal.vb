@@ -54,6 +54,13 @@ Public Class frmCommissionJournal
         End Get
     End Property
 
+    ''' <summary>The commission journal being entered.</summary>
+    Private ReadOnly Property XE() As CommissionJournal
+        Get
+            Return TryCast(MyBase.IVoucher, CommissionJournal)
+        End Get
+    End Property
+
     ''' <summary>A new voucher starts with no grid row changed.</summary>
     Private Sub ResetEventArgs()
         _RowChanged = False
@@ -190,9 +197,9 @@ Public Class frmCommissionJournal
     ''' list when it is selected.
     ''' </summary>
     Private Sub DisplayCurrencyForm()
-        Dim frmCur As frmCurrency
+        Dim frmCur As Masters.frmCurrency
         If Not cboCurrency.IsInEditMode Then
-            frmCur = New frmCurrency()
+            frmCur = New Masters.frmCurrency()
             If frmCur.ShowModuleDialog() = DialogResult.OK Then
                 cboCurrency.Focus()
 

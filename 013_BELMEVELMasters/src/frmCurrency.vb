@@ -52,6 +52,23 @@ Public Class frmCurrency
     Public Sub New(ByVal ssWID As String)
     End Sub
 
+    ''' <summary>The currency screen opened from a voucher to add a currency.</summary>
+    Public Sub New()
+        Me.New(String.Empty)
+    End Sub
+
+    ''' <summary>Shows the screen as a dialog; OK when a currency was saved.</summary>
+    Public Function ShowModuleDialog() As DialogResult
+        Return ShowDialog()
+    End Function
+
+    ''' <summary>The id of the currency on the screen (the one just saved).</summary>
+    Public ReadOnly Property CurrencyID() As Integer
+        Get
+            Return If(ID Is Nothing OrElse IsDBNull(ID), 0, CInt(ID))
+        End Get
+    End Property
+
     Private Sub frmCurrencyMaster_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
     End Sub
 
