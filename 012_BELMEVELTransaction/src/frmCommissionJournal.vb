@@ -54,6 +54,9 @@ Public Class frmCommissionJournal
         End Get
     End Property
 
+    ''' <summary>The ledgers, looked up by id for their balances.</summary>
+    Private ReadOnly Ledgers As New Masters.LedgerView()
+
     ''' <summary>The commission journal being entered.</summary>
     Private ReadOnly Property XE() As CommissionJournal
         Get
@@ -516,7 +519,7 @@ Public Class frmCommissionJournal
     Private Sub SetCurBalanceOfLedgerCombo(ByVal ID As Integer, ByVal lbl As Label)
 
         Dim CurrentBalance As Double
-        Dim Ledger As DRADEREL.Ledger = Ledgers.Find(ID)
+        Dim Ledger As Masters.Ledger = Ledgers.Find(ID)
         If Ledger IsNot Nothing Then
 
 

@@ -1266,4 +1266,13 @@ Partial Public Class Ledger
     End Function
 #End Region
 
+    ''' <summary>The ledger's current balance: the total of its postings (debit positive, credit negative).</summary>
+    Public ReadOnly Property CashBalance() As Double
+        Get
+            Dim dt As DataTable = New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT SUM(Amount) FROM AccountingAllocations WHERE LedgerID = @p0", ID)
+            If dt Is Nothing OrElse dt.Rows.Count = 0 OrElse IsDBNull(dt.Rows(0)(0)) Then Return 0
+            Return CDbl(dt.Rows(0)(0))
+        End Get
+    End Property
+
 End Class

@@ -18,6 +18,11 @@ Public Class LedgerView
         MyBase.New("Ledger", "LedgerID", sFilter)
     End Sub
 
+    ''' <summary>The ledger with that id; Nothing when there is none.</summary>
+    Public Function Find(ByVal id As Integer) As Ledger
+        Return TryCast(GetByPrimaryKey(id), Ledger)
+    End Function
+
     Public Function CreateLedger() As ILedger Implements ILedgerView.CreateLedger
         Return New Ledger(Me)
     End Function
