@@ -54,7 +54,7 @@ namespace Syncfusion.Windows.Forms.Grid
             }
             set { cellValue = value; formattedText = null; Changed(); }
         }
-        public Type CellValueType { get; set; }
+        public GridCellValueType CellValueType { get; set; }
         public string CellType { get; set; }
         /// <summary>The control that edits a text cell (stored).</summary>
         public GridTextControlType ControlType { get; set; }
