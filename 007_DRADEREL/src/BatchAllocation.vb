@@ -62,5 +62,24 @@ Imports BELMEVEL
             MfdOn = value
         End Set
     End Property
-
+    ''' <summary>The batch line's key under its item line.</summary>
+    Public Property Code As String = String.Empty
+    ''' <summary>The item line the batch line belongs to.</summary>
+    Public Property InventoryAllocation As InventoryAllocation
+    ''' <summary>The godown of the batch line.</summary>
+    Public Property Godown As GodownInfo
+    ''' <summary>The godown of the batch line (the same object as Godown).</summary>
+    Public ReadOnly Property GodownInfo As GodownInfo
+        Get
+            Return Godown
+        End Get
+    End Property
+    ''' <summary>The batch of the batch line.</summary>
+    Public Property Batch As BatchInfo
+    ''' <summary>The batch of the batch line (the same object as Batch).</summary>
+    Public ReadOnly Property BatchInfo As BatchInfo
+        Get
+            Return Batch
+        End Get
+    End Property
 End Class

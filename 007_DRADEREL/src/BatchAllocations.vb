@@ -25,6 +25,16 @@ Public Class BatchAllocations
         Return total
     End Function
 
+    ''' <summary>
+    ''' Adds a new, empty batch line whose Code is the given number and returns it.
+    ''' </summary>
+    Public Overloads Function Add(ByVal code As Double) As IBatchAllocation Implements IBatchAllocations.Add
+        Dim batch As New BatchAllocation()
+        batch.Code = CStr(code)
+        MyBase.Add(batch)
+        Return batch
+    End Function
+
     Friend Sub Save(ByVal InventoryID As Int32, ByVal StockItemID As Int32, ByVal Rate As Decimal)
 
     End Sub

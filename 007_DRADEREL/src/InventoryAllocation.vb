@@ -97,5 +97,44 @@ Imports BELMEVEL
             Return Taxclassification
         End Get
     End Property
-
+    ''' <summary>The allocation's key in its voucher's InventoryAllocations (text of the grid's Hidden cell).</summary>
+    Public Property Code As String = String.Empty
+    ''' <summary>The code of the allocation this one was copied from (memorized / altered vouchers); empty when none.</summary>
+    Public Property OrgIACode As String = String.Empty
+    ''' <summary>The stock item of the line (ID, name, whether it keeps stock, unit multiplication factor).</summary>
+    Public Property StockItem As StockItemInfo
+    ''' <summary>The godown of the line.</summary>
+    Public Property Godown As GodownInfo
+    ''' <summary>The godown of the line (the same object as Godown).</summary>
+    Public ReadOnly Property GodownInfo As GodownInfo
+        Get
+            Return Godown
+        End Get
+    End Property
+    ''' <summary>The batch of the line.</summary>
+    Public Property Batch As BatchInfo
+    ''' <summary>The batch of the line (the same object as Batch).</summary>
+    Public ReadOnly Property BatchInfo As BatchInfo
+        Get
+            Return Batch
+        End Get
+    End Property
+    ''' <summary>The voucher class the line is posted under (Nothing: none).</summary>
+    Public Property VoucherClass As VoucherClassInfo
+    Public Property PenaltyTaxRate As Decimal
+    ''' <summary>The actual quantity (ActualQuantity).</summary>
+    Public Property ActualQty As Decimal
+        Get
+            Return ActualQuantity
+        End Get
+        Set(ByVal value As Decimal)
+            ActualQuantity = value
+        End Set
+    End Property
+    ''' <summary>The item's display text the grid shows for the line (physical stock).</summary>
+    Public Property ItemInfo As String
+    ''' <summary>The batch lines of a physical stock line.</summary>
+    Public Property BatchAllocationList As New ObjectList(Of BatchAllocation)
+    ''' <summary>The cost allocations of the line.</summary>
+    Public Property AllocationList As New ObjectList(Of CostAllocation)
 End Class

@@ -22,6 +22,8 @@ Public Class PhysicalStock
         End Get
     End Property
 
+    ''' <summary>The item lines of the physical stock voucher (each with its batch lines).</summary>
+    Public Property InventoryEntryList As ObjectList(Of InventoryAllocation)
 #End Region
 
 #Region "Methods"

@@ -9,6 +9,7 @@ Imports System.Xml.XPath
 Public Class StockJournal
     Inherits Voucher
     Implements BELMEVEL.IStockJournal 'Stock Journal
+    Implements IGodownInfo
 
 #Region "Variables"
     Private mLIST_INVENTORYALLOCATIONS As BELMEVEL.IInventoryAllocations
@@ -46,6 +47,18 @@ Public Class StockJournal
         Set(ByVal Value As String)
         End Set
     End Property
+    ''' <summary>The item lines of the journal, keyed by their Code.</summary>
+    Public ReadOnly Property InventoryAllocations As New InventoryAllocationList
+    ''' <summary>The voucher classes of the journal's voucher type (Nothing: none).</summary>
+    Public Property VoucherClassList As ObjectList(Of VoucherClassInfo)
+    ''' <summary>The godown the whole journal is entered for (Nothing: none chosen).</summary>
+    Public Property Godown As Godown Implements IGodownInfo.Godown
+    ''' <summary>The projects (source and destination) of the journal.</summary>
+    Public ReadOnly Property Project As New ProjectInfo
+    ''' <summary>The total amount of the consumption (source) side.</summary>
+    Public Property DrTotal As Decimal
+    ''' <summary>The total amount of the production (destination) side.</summary>
+    Public Property CrTotal As Decimal
 #End Region
 
 #Region "Methods"
@@ -74,5 +87,11 @@ Public Class StockJournal
     Private Sub StoreCurrencyValues()
     End Sub
 #End Region
-
+    ''' <summary>Drops the journal's item lines and totals (an unsaved journal being closed or re-entered).</summary>
+    Public Overrides Sub Cleanup()
+        MyBase.Cleanup()
+        InventoryAllocations.Clear()
+        DrTotal = 0
+        CrTotal = 0
+    End Sub
 End Class

@@ -2419,5 +2419,28 @@ Public Overrides Sub Delete() Implements IVoucher.Delete
         Return TPLUSPLUS.DB.FillDataSet("SELECT * FROM Vouchers WHERE 1 = 0").Tables(0)
     End Function
 #End Region
+    ''' <summary>The voucher type as the entry screens read it (its first applicable date).</summary>
+    Public Property VoucherType As New VoucherTypeInfo
+    ''' <summary>The date of the party's bill / the reference date.</summary>
+    Public Property BillDate As Date
+    ''' <summary>The party's bill / reference number.</summary>
+    Public Property BillNo As String
+    ''' <summary>True once the voucher is saved and unchanged since.</summary>
+    Public Property IsSaved As Boolean
 
+    ''' <summary>
+    ''' What closing the voucher's screen does with it: Yes when it is saved, No when it is not (the
+    ''' screen then cleans it up). Guess: the screens only test for Cancel (keep the screen open) and
+    ''' No; no question is asked here.
+    ''' </summary>
+    Public ReadOnly Property Saved As System.Windows.Forms.DialogResult
+        Get
+            Return If(IsSaved, System.Windows.Forms.DialogResult.Yes, System.Windows.Forms.DialogResult.No)
+        End Get
+    End Property
+
+    ''' <summary>Drops what an unsaved voucher holds in memory (its lines); nothing is written.</summary>
+    Public Overridable Sub Cleanup()
+        IsSaved = False
+    End Sub
 End Class

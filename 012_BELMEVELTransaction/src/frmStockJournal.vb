@@ -281,14 +281,14 @@ Partial Public Class frmStockJournal
         ' empty visible box changes neither the label nor the document.
         If Me.Document.ID = 0 AndAlso Me.txtVoucherNo.Visible = False Then
             GetVoucherNumber(True)
-            Me.lbl_No.Text = Me.Document.VoucherTypeName + CConst_Space + Me.Document.VoucherNo
+            Me.lbl_No.Text = Me.Document.VoucherTypeName + CConst_Space + Me.Document.VoucherNumber
         ElseIf Me.txtVoucherNo.Visible AndAlso Me.txtVoucherNo.Text <> String.Empty Then
             If Not MatchRegex(MsgBoxPrompt_RegExp_VoucherNo, Regex_VoucherNo, Me.txtVoucherNo.Text) Then
                 Me.ShowErrorMsgBox(MsgBoxPrompt_RegExp_VoucherNo)
                 Me.txtVoucherNo.Focus()
             End If
             Me.lbl_No.Text = Me.Document.VoucherTypeName + CConst_Space + Me.txtVoucherNo.Text
-            Me.Document.VoucherNo = Me.txtVoucherNo.Text
+            Me.Document.VoucherNumber = Me.txtVoucherNo.Text
         End If
     End Sub
 

@@ -42,6 +42,13 @@ Namespace Global.BELMEVEL.UI.Controls
             End Set
         End Property
 
+        ''' <summary>The date typed, or applicableFrom when the typed date is earlier (or none).</summary>
+        Public ReadOnly Property Value(ByVal applicableFrom As Date) As Date
+            Get
+                Return If(Value < applicableFrom, applicableFrom, Value)
+            End Get
+        End Property
+
         ''' <summary>True when the text is a date.</summary>
         Public Overridable ReadOnly Property IsValid() As Boolean
             Get

@@ -9,4 +9,9 @@ Public Interface IBatchAllocations
     ''' The total quantity of the batch lines.
     ''' </summary>
     Function GetQuantity() As Decimal
+    ''' <summary>
+    ''' Adds a new, empty batch line under the given code and returns it (the stock journal keys a
+    ''' default batch line by a time stamp).
+    ''' </summary>
+    Overloads Function Add(ByVal code As Double) As IBatchAllocation
 End Interface
