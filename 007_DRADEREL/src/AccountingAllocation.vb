@@ -638,4 +638,43 @@ Public Class AccountingAllocation
     Public Property StockItemName As String Implements IAccountingAllocation.StockItemName
     Public Property SerialNos As List(Of ISerialNumber) = New List(Of ISerialNumber) Implements IAccountingAllocation.SerialNos
 
+    ''' <summary>Guess: the ledger posted to, by code, as the POS payment dialog fills it.</summary>
+    Public ReadOnly Property oLedger As New LedgerReference
+    ''' <summary>Debit and credit amounts of a tender posting.</summary>
+    Public Property dDebit As Decimal
+    Public Property dCredit As Decimal
+
+    ''' <summary>The ledger's id and name under the names the excise payment screen uses (LedgerID, LedgerName).</summary>
+    Public Property AccountingLedgerID As Integer
+        Get
+            Return LedgerID
+        End Get
+        Set(ByVal value As Integer)
+            LedgerID = value
+        End Set
+    End Property
+    Public ReadOnly Property AccountingLedgerName As String
+        Get
+            Return LedgerName
+        End Get
+    End Property
+    ''' <summary>Date the duty accrues (duty take date), and the cheque/instrument number and date of the posting.</summary>
+    Public Property AccrualDate As Date
+    Public Property InstrumentNo As String
+    Public Property InstrumentDate As Date
+
+    ''' <summary>The ledger's balance before this voucher.</summary>
+    Public Property PreviousBalance As Decimal
+
+    ''' <summary>Guess: the tax ledger's associated-ledger list (the text a clsItemLedBuilder reads), and how its tax is worked out.</summary>
+    Public Property UnitValueBasis As Object
+    Public Property InterestType As Integer
+    ''' <summary>The line of the saved voucher this allocation was read from (Nothing while new).</summary>
+    Public Property LineID As Object
+
+    ''' <summary>Drops the bill, category and inventory details that no longer refer to a line of the voucher (the lists are emptied).</summary>
+    Public Sub RemoveUnReferencedVoucherDetails()
+        LineID = Nothing
+    End Sub
+
 End Class

@@ -43,4 +43,43 @@ Imports BELMEVEL
 
     Public ReadOnly Property NetRate As Decimal Implements IBatchAllocation.NetRate
 
+    ''' <summary>The batch's ID in BatchMaster.</summary>
+    Public Property BatchID As Integer
+    Public Property ExpirationDate As Date
+    Public Property GodownID As Integer
+    Public Property StockItemID As Integer
+    ''' <summary>Set on the batch allocations of a physical stock voucher.</summary>
+    Public Property IsPhysicalStock As Boolean
+    ''' <summary>True once the user deleted the allocation's row.</summary>
+    Public Property IsDeleted As Boolean
+
+    ''' <summary>The batch's manufacturing date: MfdOn.</summary>
+    Public Property ManufacturingDate As Date
+        Get
+            Return MfdOn
+        End Get
+        Set(ByVal value As Date)
+            MfdOn = value
+        End Set
+    End Property
+    ''' <summary>The batch line's key under its item line.</summary>
+    Public Property Code As String = String.Empty
+    ''' <summary>The item line the batch line belongs to.</summary>
+    Public Property InventoryAllocation As InventoryAllocation
+    ''' <summary>The godown of the batch line.</summary>
+    Public Property Godown As GodownInfo
+    ''' <summary>The godown of the batch line (the same object as Godown).</summary>
+    Public ReadOnly Property GodownInfo As GodownInfo
+        Get
+            Return Godown
+        End Get
+    End Property
+    ''' <summary>The batch of the batch line.</summary>
+    Public Property Batch As BatchInfo
+    ''' <summary>The batch of the batch line (the same object as Batch).</summary>
+    Public ReadOnly Property BatchInfo As BatchInfo
+        Get
+            Return Batch
+        End Get
+    End Property
 End Class

@@ -12,6 +12,8 @@ Imports BELMEVEL
     Public Property ActualRate As String Implements IInventoryAllocation.ActualRate
     Public Property AdditionalAmount As Decimal Implements IInventoryAllocation.AdditionalAmount
     Public Property Amount As Decimal Implements IInventoryAllocation.Amount
+    ''' <summary>The tax worked out on the line's amount.</summary>
+    Public Property TaxAmount As Decimal
     Public Property Discount As Decimal Implements IInventoryAllocation.Discount
     Public Property IsDeemedPositive As Boolean Implements IInventoryAllocation.IsDeemedPositive
     Public Property MRPRate As Decimal Implements IInventoryAllocation.MRPRate
@@ -79,6 +81,12 @@ Imports BELMEVEL
     End Property
 
     Public Property LedgerID As Integer
+    ''' <summary>The BatchMaster row of the item's batch (physical stock worksheet).</summary>
+    Public Property BatchMasterID As Integer
+    ''' <summary>Set on the allocations of a physical stock voucher (Nothing until the screen sets it).</summary>
+    Public Property IsPhysicalStock As Boolean?
+    ''' <summary>True once the user deleted the allocation's row.</summary>
+    Public Property IsDeleted As Boolean
     Public Property ReferenceID As Integer
     Public Property ReferenceAllocation As Integer
     Public Property AdditionalCost As Decimal
@@ -91,5 +99,44 @@ Imports BELMEVEL
             Return Taxclassification
         End Get
     End Property
-
+    ''' <summary>The allocation's key in its voucher's InventoryAllocations (text of the grid's Hidden cell).</summary>
+    Public Property Code As String = String.Empty
+    ''' <summary>The code of the allocation this one was copied from (memorized / altered vouchers); empty when none.</summary>
+    Public Property OrgIACode As String = String.Empty
+    ''' <summary>The stock item of the line (ID, name, whether it keeps stock, unit multiplication factor).</summary>
+    Public Property StockItem As StockItemInfo
+    ''' <summary>The godown of the line.</summary>
+    Public Property Godown As GodownInfo
+    ''' <summary>The godown of the line (the same object as Godown).</summary>
+    Public ReadOnly Property GodownInfo As GodownInfo
+        Get
+            Return Godown
+        End Get
+    End Property
+    ''' <summary>The batch of the line.</summary>
+    Public Property Batch As BatchInfo
+    ''' <summary>The batch of the line (the same object as Batch).</summary>
+    Public ReadOnly Property BatchInfo As BatchInfo
+        Get
+            Return Batch
+        End Get
+    End Property
+    ''' <summary>The voucher class the line is posted under (Nothing: none).</summary>
+    Public Property VoucherClass As VoucherClassInfo
+    Public Property PenaltyTaxRate As Decimal
+    ''' <summary>The actual quantity (ActualQuantity).</summary>
+    Public Property ActualQty As Decimal
+        Get
+            Return ActualQuantity
+        End Get
+        Set(ByVal value As Decimal)
+            ActualQuantity = value
+        End Set
+    End Property
+    ''' <summary>The item's display text the grid shows for the line (physical stock).</summary>
+    Public Property ItemInfo As String
+    ''' <summary>The batch lines of a physical stock line.</summary>
+    Public Property BatchAllocationList As New ObjectList(Of BatchAllocation)
+    ''' <summary>The cost allocations of the line.</summary>
+    Public Property AllocationList As New ObjectList(Of CostAllocation)
 End Class

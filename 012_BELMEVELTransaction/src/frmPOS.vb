@@ -31,6 +31,93 @@ Partial Public Class frmPOS
     Private Enum CacheKeys : [FillPartyList] : [GetStockItemClosing] : [FillLedger] : [FillTaxLedger] : End Enum
     Private colWidthIndexer As System.Collections.ArrayList
     Private dtItemName As DataTable
+    ''' <summary>The date and id of the voucher on screen as the look-ups and saves take them, and whether the screen is loading.</summary>
+    ''' <summary>The POS invoice on screen.</summary>
+    Private voucher As New DRADEREL.POSInvoice
+    Private voucher_date As Date
+    Private voucher_id As Integer
+    Private isLoading As Boolean
+
+    ''' <summary>Guess: labels of the base currency and the tax ledger detail panel the screen shows (not placed by the designer).</summary>
+    Private lbl_Base_Val As New Label
+    Private lbl_Base_val_count As New Label
+    Private LedgerDetail As New Panel
+
+    ''' <summary>Shows the base currency's short form (symbol) in the label.</summary>
+    Private Sub SetBaseCurrencyShortFormEx(ByVal lbl As Label)
+        lbl.Text = Globalization.CultureInfo.CurrentCulture.NumberFormat.CurrencySymbol
+    End Sub
+
+    ''' <summary>The item and ledger grids get their header rows and column counts.</summary>
+    Private Sub ResuabableGridLayout()
+        grd.Rows.HeaderCount = 0
+        grd1.Rows.HeaderCount = 0
+    End Sub
+
+    ''' <summary>Fills the tax ledger row's details (rate and side) as any ledger row's.</summary>
+    Private Sub FillTaxLedgerDetails(ByVal rowIndex As Integer)
+        FillLedgerDetails(rowIndex)
+    End Sub
+
+    ''' <summary>Whether a ledger of that name exists under groups of the type.</summary>
+    Private Function LineName_Local(ByVal ledgerName As String, ByVal groupType As LedgerGroupType) As Boolean
+        Dim dt As DataTable = New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT l.LedgerName FROM Ledger l INNER JOIN Groups g ON g.ID = l.GroupID WHERE l.LedgerName = @p0 AND g.GroupType = @p1", ledgerName, CInt(groupType))
+        Return dt IsNot Nothing AndAlso dt.Rows.Count > 0
+    End Function
+
+    ''' <summary>Guess: the name of the ledger a voucher master code stands for (NTS: not specified tax, STS: sales tax).</summary>
+    Private Function VoucherMaster(ByVal code As String) As String
+        Select Case code
+            Case "NTS" : Return NOTSPECIFIED
+            Case "STS" : Return "Sales Tax"
+        End Select
+        Return code
+    End Function
+
+    ''' <summary>Guess: the ledger type (normal 0, bill-wise 1) of the tax kind's ledgers, as set for the company.</summary>
+    Private Function LedgerType(ByVal taxKind As String) As Integer
+        Dim dt As DataTable = New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT LedgerType FROM Ledger WHERE LedgerName = @p0", taxKind)
+        If dt Is Nothing OrElse dt.Rows.Count = 0 OrElse IsDBNull(dt.Rows(0)(0)) Then Return 0
+        Return CInt(dt.Rows(0)(0))
+    End Function
+
+    ''' <summary>Creates a ledger of the name and type (normal or bill-wise) under Duties and Taxes.</summary>
+    Private Sub CreateLedger_Local(ByVal ledgerName As String, ByVal ledType As Integer)
+        Call New Global.BELMEVEL.DBMisc().ExecSQLQuery("INSERT INTO Ledger (LedgerName, LedgerType, GroupID) SELECT @p0, @p1, ID FROM Groups WHERE GroupType = @p2", ledgerName, ledType, CInt(LedgerGroupType.Duties_Taxes))
+    End Sub
+
+    ''' <summary>
+    ''' Guess: the item line without batch lines gets one default batch line with the whole
+    ''' quantity and amount ("Primary Batch"); a line that has batch lines keeps them.
+    ''' </summary>
+    Private Sub FillDefaultBatchAllocationsList(ByVal IA As InventoryAllocation)
+        If IA Is Nothing OrElse IA.BatchAllocations.Count > 0 Then Exit Sub
+        IA.BatchAllocations.Add(New BatchAllocation With {.BatchName = "Primary Batch", .Quantity = IA.Quantity, .Amount = IA.Amount})
+    End Sub
+
+    ''' <summary>Readies the voucher for its save: it keeps the id of the voucher on screen.</summary>
+    Private Sub BeforeSaveVoucher(ByVal iVouchersID As Integer)
+        voucher_id = iVouchersID
+    End Sub
+
+    ''' <summary>The date of the voucher on screen.</summary>
+    Private ReadOnly Property VoucherDate() As Date
+        Get
+            Return dtp_VoucherDate.Value
+        End Get
+    End Property
+
+    ''' <summary>The id of the voucher on screen (0 while new).</summary>
+    Private ReadOnly Property VoucherId() As Integer
+        Get
+            Return VouchersID
+        End Get
+    End Property
+
+    ''' <summary>An amount as the tender labels show it (two decimals, grouped).</summary>
+    Private Function ShowMoney(ByVal amount As Decimal) As String
+        Return amount.ToString("#,##0.00")
+    End Function
     Private iStartRow As Integer
     Private dtLedgerName As DataTable
     Private ItemID As Integer
@@ -46,6 +133,9 @@ Partial Public Class frmPOS
     ''' </summary>
     Private Enum eCol : [ItemName] = 3 : [ActualQty] : [BilledQty] : [Rate] : [Per] : [Discount] : [Amount] : End Enum
     Private Enum eColPayment : [Heading] = 1 : [Narration] : End Enum
+    ' The invoice numbering of the voucher type: prefix, suffix, last number used and whether numbering is on ("0" = off).
+    Private Enum eVoucherPrefixInfo : [Prefix] : [Suffix] : [CurrentNumber] : [Frozen] : End Enum
+    Private VoucherPrefix_Local(eVoucherPrefixInfo.Frozen) As String
     Private Invoice As InvoiceVoucher
     Private AmountToCalculate As Decimal
     Private VoucherTypeId, OldLedgerId As Integer
@@ -109,7 +199,7 @@ Partial Public Class frmPOS
     ''' </summary>
     Private Function SetWeekDay() As String
         Dim dDate As DateTime
-        If dtp_VoucherDate.Value Is Nothing Then
+        If dtp_VoucherDate.Value = Nothing Then
             Return ""
         End If
         If CDate(dtp_VoucherDate.Text) = CDate("01-jan-1900") Then
@@ -123,7 +213,7 @@ Partial Public Class frmPOS
     End Function
     Private Sub BeforeLoad(ByVal VoucherDate As Date)
         'Get all the table object from cache
-        If Globals.POS_ShowItems = "YES" Then
+        If DRADEREL.Globals.POS_ShowItems = "YES" Then
             pnlQuickAccessButtons.Show()
         Else
             pnlQuickAccessButtons.Hide()
@@ -132,7 +222,7 @@ Partial Public Class frmPOS
         ' Set this before the cache calls below, because the FillLedger factory reads the
         ' voucher_date field, not the parameter.
         voucher_date = VoucherDate
-        internalMemoryCache.GetOrAddExisting(CacheKeys.GetStockItemClosing.ToString, Function() (BL.Inventory.frmStockItem.GetStockItemClosing(VoucherDate, 0, , Globals.IsOpeningAllowedAfterTransactions())))
+        internalMemoryCache.GetOrAddExisting(CacheKeys.GetStockItemClosing.ToString, Function() (BL.Inventory.frmStockItem.GetStockItemClosing(VoucherDate, 0, , DRADEREL.Globals.IsOpeningAllowedAfterTransactions())))
         ' Uses the same GetStockItemClosing key as the line above, so both calls share one
         ' cache entry.
         dtItemName = internalMemoryCache.GetOrAddExisting(CacheKeys.GetStockItemClosing.ToString, Function() (BL.Inventory.frmStockItem.GetStockItemClosing(VoucherDate)))
@@ -173,11 +263,11 @@ Partial Public Class frmPOS
                     AAOfTaxLedger = GetTaxLedgerObject(TaxLedgerRow.MGRID)
                     AAOfItem = GetInventoryObject(ItemRows.MGRID)
                     ' Searching RefLedID into associatedLedger
-                    For Each sublayer1 In CType(If(CType(IIf(TypeOf AAOfTaxLedger.UnitValueBasis Is String, New clsItemLedBuilder(CStr(IIf(TypeOf AAOfTaxLedger.UnitValueBasis Is String, AAOfTaxLedger.UnitValueBasis, Nothing))), Nothing), clsItemLedBuilder).AssociatedLedger Is Nothing, Nothing, New clsItemLedBuilder(CStr(IIf(TypeOf AAOfTaxLedger.UnitValueBasis Is String, AAOfTaxLedger.UnitValueBasis, Nothing))).AssociatedLedger.Item(CInt(IIf(TypeOf AAOfItem.LedgerID Is Integer, AAOfItem.LedgerID, Nothing))).SubLayer1), System.Collections.ObjectModel.ReadOnlyCollection(Of clsLedgerItem))
+                    For Each sublayer1 In CType(If(CType(IIf(TypeOf AAOfTaxLedger.UnitValueBasis Is String, New clsItemLedBuilder(CStr(IIf(TypeOf AAOfTaxLedger.UnitValueBasis Is String, AAOfTaxLedger.UnitValueBasis, Nothing))), Nothing), clsItemLedBuilder).AssociatedLedger Is Nothing, Nothing, New clsItemLedBuilder(CStr(IIf(TypeOf AAOfTaxLedger.UnitValueBasis Is String, AAOfTaxLedger.UnitValueBasis, Nothing))).AssociatedLedger.Item(CInt(IIf(TypeOf CObj(AAOfItem.LedgerID) Is Integer, AAOfItem.LedgerID, Nothing))).SubLayer1), System.Collections.ObjectModel.ReadOnlyCollection(Of clsLedgerItem))
                         ' Math.Abs makes a negative (return) amount give a positive tax base.
                         ' The amount is rounded to CurrencyRoundOffNumber before the
                         ' percentage is applied.
-                        dItemAmount = Math.Abs(Decimal.Round(AAOfItem.Amount, Globals.CurrencyRoundOffNumber))
+                        dItemAmount = Math.Abs(Decimal.Round(AAOfItem.Amount, DRADEREL.Globals.CurrencyRoundOffNumber))
                         Select Case AAOfTaxLedger.InterestType
 
                             Case TypeOfCalculation.AdditionalExcise
@@ -212,7 +302,7 @@ Partial Public Class frmPOS
                                 ' The rate is read from the sub-ledger's ClosingBalance as a
                                 ' percentage.
                                 dTaxPercent = sublayer1.ClosingBalance
-                                AAOfTaxLedger.Amount = Decimal.Round(dItemAmount * (dTaxPercent / 100), Globals.CurrencyRoundOffNumber)
+                                AAOfTaxLedger.Amount = Decimal.Round(dItemAmount * (dTaxPercent / 100), DRADEREL.Globals.CurrencyRoundOffNumber)
                                 ' TaxAmount is added to and never reset here, so running this
                                 ' again adds the tax a second time. The ledger's Amount is
                                 ' overwritten on each pass and keeps the last share computed.
@@ -366,11 +456,11 @@ Partial Public Class frmPOS
         Dim POS_ShowItems_As_String As String = CStr(UserTrackFeatures.ReadSetting(eFeaturesMenuPOS.POS_ShowItems, ""))
         Dim new_POS_ShowItems As String = CStr(IIf(POS_ShowItems_As_String = "Disable QA Buttons", "NO", "YES"))
         ' As value was changed, save it in DB
-        If new_POS_ShowItems <> Globals.POS_ShowItems Then
-            Globals.POS_ShowItems = CStr(IIf(POS_ShowItems_As_String = "Disable QA Buttons", "NO", "YES"))
+        If new_POS_ShowItems <> DRADEREL.Globals.POS_ShowItems Then
+            DRADEREL.Globals.POS_ShowItems = CStr(IIf(POS_ShowItems_As_String = "Disable QA Buttons", "NO", "YES"))
             UserTrackFeatures.UpdateVal(eFeaturesMenuPOS.POS_ShowItems, POS_ShowItems_As_String)
         End If
-        If Globals.POS_ShowItems = "YES" Then
+        If DRADEREL.Globals.POS_ShowItems = "YES" Then
             pnlQuickAccessButtons.Show()
         Else
             pnlQuickAccessButtons.Hide()
@@ -716,8 +806,8 @@ Partial Public Class frmPOS
         isLoading = True
 
         ' Initialize grid
-        grd = GridExtensions.GridFactory.GetInstance(frmPOS, "POSCash")
-        grd1 = GridExtensions.GridFactory.GetInstance(frmPOS, "POSCashLedger")
+        grd = GridExtensions.GridFactory.GetInstance(Me, "POSCash")
+        grd1 = GridExtensions.GridFactory.GetInstance(Me, "POSCashLedger")
 
         SetBaseCurrencyShortFormEx(lbl_Base_Val)
         SetBaseCurrencyShortFormEx(lbl_Base_val_count)

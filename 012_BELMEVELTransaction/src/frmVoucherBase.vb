@@ -57,6 +57,10 @@ Public Class frmVoucherBase
     ''' <summary>The columns of the voucher list the screen offers (id##caption*width... as the lists read them).</summary>
     Protected ListColumns As String = String.Empty
     Protected AutoNumber As Boolean
+    ''' <summary>The voucher list of the screen: its groups, the procedure that lists the vouchers and that procedure's parameters.</summary>
+    Protected GroupList As String()
+    Protected ListSP As String = String.Empty
+    Protected ListSPParams As FilterParam()
     Protected SaveMasterTime As Boolean = True
     Protected PageSignature As String = String.Empty
     Protected IsChildForm As Boolean
@@ -74,6 +78,10 @@ Public Class frmVoucherBase
     Protected ChequeDate As Date
     Protected AccountBookIDs As Integer() = New Integer() {0}
     Protected ShortcutKeys As New ArrayList
+    ''' <summary>True while the user is changing the entry (the screens set it as keys come in).</summary>
+    Protected IsEdited As Boolean
+    ''' <summary>True once the voucher on screen was changed and not yet saved.</summary>
+    Protected IsVoucherModified As Boolean
 
     ''' <summary>The voucher being entered.</summary>
     Protected Property Document() As DRADEREL.Voucher
@@ -111,6 +119,22 @@ Public Class frmVoucherBase
         End Get
     End Property
 #End Region
+
+    ''' <summary>Moves the cursor to the control (Enter on a header field goes on to the grid).</summary>
+    Protected Sub MoveCursor(ByVal target As Control)
+        If target IsNot Nothing AndAlso target.CanFocus Then target.Focus()
+    End Sub
+
+    ''' <summary>A voucher screen for the voucher type (by id).</summary>
+    Public Sub New(ByVal iVoucherTypeID As Integer)
+        Me.New()
+        VoucherTypeID = iVoucherTypeID
+    End Sub
+
+    ''' <summary>A voucher screen for the voucher type (by abbreviation and id).</summary>
+    Public Sub New(ByVal sVoucherTypeAbbr As String, ByVal iVoucherTypeID As Integer)
+        Me.New(iVoucherTypeID)
+    End Sub
 
     Public Sub New()
         MyBase.New()
@@ -199,6 +223,16 @@ Public Class frmVoucherBase
 
 #Region " Save helpers "
     ''' <summary>Tells the screen a voucher was saved: AfterMasterSave2, then the MasterSaved event.</summary>
+    ''' <summary>The next voucher number of the type on that date (numbering of the voucher type).</summary>
+    Protected Function GetNewVoucherNumber(ByVal voucherDate As Date, ByVal voucherTypeID As Integer) As String
+        Return Global.BELMEVEL.NumberingVoucher.GetNewVoucherNumber(voucherDate, voucherTypeID)
+    End Function
+
+    ''' <summary>The next voucher number of the screen's voucher type today.</summary>
+    Protected Function GetNewVoucherNumber() As String
+        Return GetNewVoucherNumber(Date.Today, VoucherTypeID)
+    End Function
+
     Protected Sub OnMasterSave(ByVal e As MasterSaveEventArgs)
         IsSaved = True
         AfterMasterSave2(e)
@@ -229,6 +263,110 @@ Public Class frmVoucherBase
             Return cmd.ExecuteNonQuery()
         End Using
     End Function
+
+    ''' <summary>Runs a statement with parameters (@p0, @p1...) inside the open transaction; its first value.</summary>
+    Private Function ExecuteScalarInTrans(ByVal sql As String, ByVal ParamArray values() As Object) As Object
+        Using cmd As New SqlCommand(sql, _connection, _transaction)
+            For i As Integer = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, If(values(i), DBNull.Value))
+            Next
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Guess: writes one accounting allocation (ledger, amount, narration, instrument) of the voucher
+    ''' in the open transaction and gives its new id; ParentID links it to the allocation it offsets.
+    ''' </summary>
+    Protected Function InsertAccountingAllocations(ByVal iVoucherTypeID As Integer, ByVal iVouchersID As Integer, ByVal dVoucherDate As Date, ByVal iLedgerID As Integer, ByVal dAmount As Decimal, ByVal iParentID As Integer, ByVal sNarration As String, Optional ByVal dAccrualDate As Date = Nothing, Optional ByVal sInstrumentNo As String = Nothing, Optional ByVal dInstrumentDate As Date = Nothing, Optional ByVal iCostCentreID As Integer = 0, Optional ByVal iCurrencyID As Integer = 0, Optional ByVal dForexAmount As Decimal = 0, Optional ByVal sChqNo As String = Nothing) As Integer
+        Return CInt(ExecuteScalarInTrans("INSERT INTO AccountingAllocations (VouchersID, LedgerID, Amount, ParentID, Narration, AccrualDate, InstrumentNo, InstrumentDate) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7); SELECT SCOPE_IDENTITY()", _
+            iVouchersID, iLedgerID, dAmount, iParentID, sNarration, If(dAccrualDate = Nothing, Nothing, CObj(dAccrualDate)), If(sChqNo, sInstrumentNo), If(dInstrumentDate = Nothing, Nothing, CObj(dInstrumentDate))))
+    End Function
+
+    ''' <summary>
+    ''' Writes the voucher's master row (type, date, narration, amount) in the open transaction,
+    ''' keeps its id in VouchersID and links the given allocation to it. False when nothing was written.
+    ''' </summary>
+    Protected Function InsertVoucherMaster(ByVal iVoucherTypeID As Integer, ByVal dVoucherDate As Date, ByVal iAccountingAllocationID As Integer, Optional ByVal iPartyLedgerID As Integer = 0, Optional ByVal sVoucherNo As String = Nothing, Optional ByVal Narration As String = Nothing, Optional ByVal TransactionAmount As Decimal = 0) As Boolean
+        Dim id As Object = ExecuteScalarInTrans("INSERT INTO Vouchers (VoucherTypesID, VoucherDate, VoucherNo, Narration, Amount) VALUES (@p0, @p1, @p2, @p3, @p4); SELECT SCOPE_IDENTITY()", _
+            iVoucherTypeID, dVoucherDate, sVoucherNo, Narration, TransactionAmount)
+        If id Is Nothing OrElse IsDBNull(id) Then Return False
+        VouchersID = CInt(id)
+        ExecuteScalarInTrans("UPDATE AccountingAllocations SET VouchersID = @p0 WHERE ID = @p1", VouchersID, iAccountingAllocationID)
+        Return True
+    End Function
+
+    ''' <summary>Guess: records that the debit ledger was set off against the credit ledger for the amount (the two allocations named). False on failure.</summary>
+    Protected Function InsertVoucherDebitCreditDetails(ByVal iVoucherTypeID As Integer, ByVal iDebitLedgerID As Integer, ByVal iCreditLedgerID As Integer, ByVal dAmount As Decimal, ByVal iAllocationID As Integer, ByVal iParentAllocationID As Integer) As Boolean
+        Try
+            Dim db As New Global.BELMEVEL.DBMisc()
+            db.ExecSQLQuery("INSERT INTO VoucherDebitCreditDetails (VoucherTypeID, DebitLedgerID, CreditLedgerID, Amount, AccountingAllocationID, ParentAccountingAllocationID) VALUES (@p0, @p1, @p2, @p3, @p4, @p5)", iVoucherTypeID, iDebitLedgerID, iCreditLedgerID, dAmount, iAllocationID, iParentAllocationID)
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>Guess: the account book (voucher series) the screen posts to, as its id and screen know it.</summary>
+    Protected Function GetAccountBookInfoObject(ByVal accountBookID As Integer, ByVal formID As Integer, ByVal owner As Form) As AccountBook
+        Return New AccountBook With {.ID = accountBookID, .FormID = formID}
+    End Function
+
+    ''' <summary>The look of the screen (font and colours the designers set).</summary>
+    Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
+    ''' <summary>The shortcut key manager of the screen and whether its shortcuts are on (stored).</summary>
+    Public Property ShortcutKeyManager1 As Object
+    Public Property ShortcutsEnabled As Boolean = True
+
+    ''' <summary>The company's features changed: the screen shows or hides what depends on them (refreshes itself).</summary>
+    Public Overridable Sub FeaturesChanged()
+        Me.Refresh()
+    End Sub
+
+    ''' <summary>The attachment chosen on the screen (0 when none).</summary>
+    Protected AttachmentID As Integer
+
+    ''' <summary>Hands the attachment chosen on the screen to the voucher being saved.</summary>
+    Protected Sub SetAttachmentIDOnVoucher()
+        If Document IsNot Nothing Then Document.AttachmentId = AttachmentID
+    End Sub
+
+    ''' <summary>
+    ''' Writes the voucher's master row (type, date, the number in numberColumn of the row the
+    ''' screen filled, when it has one) and reports the save (OnMasterSave) with the new id.
+    ''' </summary>
+    Protected Sub SaveMaster(ByVal numberColumn As String, ByVal dt As DataTable)
+        Dim number As String = Nothing
+        If dt IsNot Nothing AndAlso dt.Rows.Count > 0 AndAlso dt.Columns.Contains(numberColumn) Then number = CStr(dt.Rows(0)(numberColumn) & "")
+        BeginTrans()
+        Try
+            If Not InsertVoucherMaster(VoucherTypeID, StartDateTime, 0, , number) Then
+                RollbackTrans()
+                Exit Sub
+            End If
+            CommitTrans()
+        Catch
+            RollbackTrans()
+            Throw
+        End Try
+        OnMasterSave(New MasterSaveEventArgs With {.VouchersID = VouchersID, .Success = True})
+    End Sub
+
+    ''' <summary>Add while a new voucher is entered, Edit once it has an id.</summary>
+    Protected ReadOnly Property FormEditMode() As Editmode
+        Get
+            Return If(VouchersID > 0, Editmode.Edit, Editmode.Add)
+        End Get
+    End Property
+
+    ''' <summary>Ends editing of the active control (its value is validated and kept).</summary>
+    Protected Sub EndEdit()
+        Me.Validate()
+    End Sub
+
+    ''' <summary>Guess: cheque number and date are entered only on voucher types whose cheque feature is on; here they stay as the designer shows them.</summary>
+    Protected Sub CheckChequeFeaturePositionForVoucherType(ByVal vt As VoucherTypes)
+    End Sub
 
     ''' <summary>Commits the transaction BeginTrans started and closes its connection.</summary>
     Protected Sub CommitTrans()

@@ -12,6 +12,23 @@ Namespace Global.BELMEVEL.UI.Controls
             MaxLength = 10
         End Sub
 
+        ''' <summary>The years of the financial-year range the screen allows (shown in the calendar / accepted).</summary>
+        Public Property MaxCalendarYear() As Integer
+        Public Property MinCalendarYear() As Integer
+        Public Property MaxValueYear() As Integer
+        Public Property MinValueYear() As Integer
+
+        ''' <summary>Set when the date was changed; the screen clears it once saved.</summary>
+        ''' <summary>The part of the books the date is entered for (stored), and the date the box treats as today.</summary>
+        Public Property AccSection() As AccountingSection
+        Public Property CurrentDate() As Date
+        Public Property IsDirty() As Boolean
+
+        Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
+            IsDirty = True
+            MyBase.OnTextChanged(e)
+        End Sub
+
         ''' <summary>The date typed; the text when set.</summary>
         Public Overridable Property Value() As Date
             Get
@@ -23,6 +40,13 @@ Namespace Global.BELMEVEL.UI.Controls
             Set(ByVal value As Date)
                 Text = value.ToString(DateFormat, Globalization.CultureInfo.InvariantCulture)
             End Set
+        End Property
+
+        ''' <summary>The date typed, or applicableFrom when the typed date is earlier (or none).</summary>
+        Public ReadOnly Property Value(ByVal applicableFrom As Date) As Date
+            Get
+                Return If(Value < applicableFrom, applicableFrom, Value)
+            End Get
         End Property
 
         ''' <summary>True when the text is a date.</summary>
@@ -50,6 +74,28 @@ Namespace Global.BELMEVEL.UI.Controls
         Public Property NullValue() As Object
         Public Property OutOfRangeErrorMessage() As String
         Public Property Border3DStyle() As Border3DStyle
+
+        ''' <summary>The date of the voucher the box shows: its Value.</summary>
+        Public Property VoucherDate() As Date
+            Get
+                Return Value
+            End Get
+            Set(ByVal value As Date)
+                Me.Value = value
+            End Set
+        End Property
+
+        ' Looks-only settings the voucher screens' designers set; stored.
+        Public Property CentsSeparator() As Char
+        Public Property DateSeparator() As String
+        Public Property DayName() As String
+        Public Property DayNumber() As Integer
+        Public Property IsVoucherTypeBaseDateFormat() As Boolean
+        Public Property MonthName() As String
+        Public Property MonthNo() As Integer
+        Public Property SetDateFormat() As enumDateFormatType
+        Public Property ShowToolTips() As Boolean
+        Public Property YearOfDate() As Integer
 
         ''' <summary>False makes the box read-only.</summary>
         Public Property AllowEditing() As Boolean

@@ -24,5 +24,8 @@ namespace GridExtensions
         public bool PrintWithBestFit { get; set; }
         /// <summary>How the cells look (stored).</summary>
         public GridCellAppearance CellAppearance { get; } = new GridCellAppearance();
+        /// <summary>How cell values and row heights are given (stored).</summary>
+        public Syncfusion.Styles.AppearanceValueType CellValueType { get; set; }
+        public Syncfusion.Windows.Forms.Grid.GridSizeType RowHeightType { get; set; }
     }
 }

@@ -11,7 +11,7 @@ using System.Windows.Forms;
 
 namespace Syncfusion.Windows.Forms.Grid
 {
-    public enum GridResizeToFitOptions { None, IncludeHeaders, NoShrinkSize }
+    public enum GridResizeToFitOptions { None, IncludeHeaders, NoShrinkSize, UseDefaults }
 
     public class GridControlBase : Control
     {
@@ -403,7 +403,7 @@ namespace Syncfusion.Windows.Forms.Grid
                 editing = false;
                 OnSaveCellInfo(e);
                 if (e.Cancel) { editing = true; editBox.Focus(); return false; }
-                if (!e.Handled) model[cc.RowIndex, cc.ColIndex].CellValue = ConvertValue(s.Text, model[cc.RowIndex, cc.ColIndex].CellValueType);
+                if (!e.Handled) { model[cc.RowIndex, cc.ColIndex].CellValue = ConvertValue(s.Text, model[cc.RowIndex, cc.ColIndex].CellValueType); model.Rows[cc.RowIndex].CellChanged = true; }
                 OnCurrentCellAcceptedChanges(EventArgs.Empty);
             }
             editing = false;

@@ -20,6 +20,11 @@ namespace Syncfusion.Windows.Forms.Grid
             get { return rows ? model.RowCount : model.ColCount; }
             set { if (rows) model.RowCount = value; else model.ColCount = value; }
         }
+        /// <summary>Sets the sizes (widths or heights) of rows (columns) 0, 1, 2... in order.</summary>
+        public int[] Size
+        {
+            set { if (value == null) return; GridModelRowColSizes s = rows ? model.RowHeights : model.ColWidths; for (int i = 0; i < value.Length; i++) s[i] = value[i]; }
+        }
         public int HeaderCount { get; set; }
         /// <summary>The row (column) of the current cell.</summary>
         public int Current { get { return rows ? model.CurrentCell.RowIndex : model.CurrentCell.ColIndex; } }
@@ -50,6 +55,8 @@ namespace Syncfusion.Windows.Forms.Grid
         }
 
         public bool IsHidden(int index) { return hidden.Contains(index); }
+        /// <summary>Hidden[i]: whether row (column) i is hidden.</summary>
+        public GridModelHideRowColsIndexer Hidden { get { return new GridModelHideRowColsIndexer(this); } }
         internal void SetHidden(int index, bool value) { if (value) hidden.Add(index); else hidden.Remove(index); model.OnChanged(); }
 
         /// <summary>Removes rows (columns) from..to and shifts the later ones up.</summary>

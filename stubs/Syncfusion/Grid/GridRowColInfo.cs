@@ -13,6 +13,9 @@ namespace Syncfusion.Windows.Forms.Grid
 
         public int Index { get; internal set; }
 
+        /// <summary>Whether the row (column) is hidden (the same as Hidden).</summary>
+        public bool IsHidden { get { return Hidden; } }
+
         public bool Hidden
         {
             get { return (row ? model.Rows : model.Cols).IsHidden(Index); }
@@ -26,6 +29,8 @@ namespace Syncfusion.Windows.Forms.Grid
             get { return (row ? model.Rows : model.Cols).GroupLevel[Index]; }
             set { (row ? model.Rows : model.Cols).GroupLevel[Index] = value; }
         }
+        /// <summary>True once a cell of the row was edited by the user.</summary>
+        public bool CellChanged { get; set; }
 
         /// <summary>The header cell's text (row 0 of a column, column 0 of a row).</summary>
         public string Caption

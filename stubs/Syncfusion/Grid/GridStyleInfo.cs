@@ -40,6 +40,12 @@ namespace Syncfusion.Windows.Forms.Grid
             get { return cellValue == null || cellValue is DBNull ? "" : Convert.ToString(cellValue); }
             set { CellValue = value; }
         }
+        /// <summary>Empties the cell's value.</summary>
+        public void ResetText() { CellValue = null; }
+        /// <summary>The cell's own style: the cell itself (Style.ReadOnly etc. set it).</summary>
+        public GridStyleInfo Style { get { return this; } }
+        /// <summary>The text the cell shows: FormattedText.</summary>
+        public string DisplayText { get { return FormattedText; } }
         /// <summary>The text as shown: Format applied to a numeric or date value.</summary>
         public string FormattedText
         {
@@ -51,7 +57,7 @@ namespace Syncfusion.Windows.Forms.Grid
             }
             set { cellValue = value; formattedText = null; Changed(); }
         }
-        public Type CellValueType { get; set; }
+        public GridCellValueType CellValueType { get; set; }
         public string CellType { get; set; }
         /// <summary>The control that edits a text cell (stored).</summary>
         public GridTextControlType ControlType { get; set; }
@@ -59,6 +65,20 @@ namespace Syncfusion.Windows.Forms.Grid
         public GridCellModelBase CellModel { get; set; }
         public string Format { get; set; }
         public object Tag { get; set; }
+        public string Description { get; set; }
+        /// <summary>Cell fields of the older voucher grid the excise screen was written for (stored):
+        /// display format, fore/back colour as OLE colour numbers, column width, right-to-left,
+        /// validated mark, and the ledger id / amount the cell stands for.</summary>
+        public int CellVDF { get; set; }
+        /// <summary>How the cell is drawn (stored).</summary>
+        public GridCellAppearance CellAppearance { get; set; }
+        public int CellFGC { get; set; }
+        public int CellBKC { get; set; }
+        public int ColWidth { get; set; }
+        public bool RightToLeft { get; set; }
+        public bool WasValidated { get; set; }
+        public int AccountingLedgerID { get; set; }
+        public decimal Amount { get; set; }
         public bool Enabled { get; set; } = true;
         /// <summary>Whether the cell's column (row) stays in view when the grid scrolls; stored.</summary>
         public bool FrozenCol { get; set; }

@@ -10,6 +10,12 @@ Namespace UI.Controls
 
         ''' <summary>The popup's skin as the designers set it (looks only).</summary>
         Public ReadOnly Property LookAndFeel As New PopupLookAndFeel
+        ''' <summary>The popup's page area.</summary>
+        Public ReadOnly Property Popup1() As New MultiPagePopupPage With {.Dock = DockStyle.Fill}
+
+        Public Sub New()
+            Controls.Add(Popup1)
+        End Sub
 
         Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
             If keyData = Keys.Escape Then
