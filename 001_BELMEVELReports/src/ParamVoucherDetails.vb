@@ -55,11 +55,13 @@ Public Class ParamVoucherDetails
 
     ''' <summary>
     ''' The vouchers of LedgerID with their depreciation: LedgerID, VoucherDate, Amount, TotalDays,
-    ''' Rate and Depreciation, as the voucher-details screen reads them. Guess: the table name
-    ''' (tblDepreciationVoucher) is taken from what the columns describe.
+    ''' Rate and Depreciation, as the voucher-details screen reads them, built by
+    ''' DepreciationVoucherData.
     ''' </summary>
     Public Function GetData() As DataTable
-        Return New DBMisc().GetDataTableSQL("SELECT LedgerID, VoucherDate, Amount, TotalDays, Rate, Depreciation FROM tblDepreciationVoucher WHERE LedgerID = @p0 AND Type = @p1", mLedgerID, mType)
+        Dim data As New DepreciationVoucherData
+        data.DisplayOptions = Me
+        Return CType(data.GetData(), DataTable)
     End Function
 
 

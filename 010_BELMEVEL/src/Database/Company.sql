@@ -980,3 +980,8 @@ ALTER TABLE tblCurrency ADD RemoteID nvarchar(50) NULL
 GO
 CREATE TABLE RemoteMasters (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Type nvarchar(50) NULL, Name nvarchar(255) NULL, RemoteID nvarchar(50) NULL, AlterID int NOT NULL DEFAULT 0)
 GO
+
+-- A fixed-asset ledger's yearly depreciation rate, a percentage (001 depreciation reports:
+-- DatabaseLayer.DBLedger.GetRate, FactoryDepreciation).
+ALTER TABLE LEDGER ADD DepreciationRate decimal(18,4) NULL
+GO
