@@ -25,11 +25,11 @@ Public Class DepreciationVoucherData
 
             If IsBillWiseOn() = True Then
                 OutRows = GetDepreciationAdditionDetailsForBillWise()
-                OutRows = GetDepreciationDeductionDetailsForBillWise()
+                OutRows.AddRange(GetDepreciationDeductionDetailsForBillWise())
 
             Else
                 OutRows = GetDepreciationAdditionDetails()
-                OutRows = GetDepreciationDeductionDetails()
+                OutRows.AddRange(GetDepreciationDeductionDetails())
             End If
 
 

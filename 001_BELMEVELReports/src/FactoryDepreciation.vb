@@ -108,7 +108,7 @@ Public NotInheritable Class FactoryDepreciation
         Dim fyStart As Date = WmsFyStartDate
         Dim fyEnd As Date = fyStart.AddYears(1).AddDays(-1)
         Dim yearDays As Integer = (fyEnd - fyStart).Days + 1
-        Dim rate As Decimal = CDec(Val(DatabaseLayer.DBLedger.GetRate(ledgerID)))
+        Dim rate As Decimal = CDec(DatabaseLayer.DBLedger.GetRate(ledgerID))
 
         Dim sql As String
         If billWise Then
