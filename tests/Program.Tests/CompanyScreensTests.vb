@@ -162,4 +162,25 @@ Public Class CompanyScreensTests
             companies.Dispose()
         End Try
     End Sub
+    <Fact>
+    Public Sub AltROpensTheReportsGalleryWhoseDayBookEntryOpensTheDayBookInTheMainWindow()
+        Dim companies As New BELMEVEL.CompanyCollection
+        companies.OpenCompany("HomeCo", True)
+        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            main.Show()
+            Application.DoEvents()
+            main.GetType().GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, New Object() {New Message, Keys.Alt Or Keys.R})
+            Dim list As ListView = main.MdiChildren.OfType(Of ReportForm)().Single().Controls.OfType(Of ListView)().Single()
+            list.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "DayBook").Selected = True
+            GetType(ListView).GetMethod("OnItemActivate", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(list, New Object() {EventArgs.Empty})
+            Assert.Single(main.MdiChildren, Function(f) f.GetType().Name = "frmDayBook")
+        Finally
+            main.Hide()
+            main.Dispose()
+            Singleton.BELMEVELInstance = Nothing
+            companies.Dispose()
+        End Try
+    End Sub
 End Class

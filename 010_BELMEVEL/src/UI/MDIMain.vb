@@ -309,6 +309,7 @@ Partial Public Class MDIMain
         Try
 
             BELMEVEL.Masters.WindowView.HomeModule = Me
+            BELMEVEL.Reports.App.MainForm = Me
             mDBHandle = Get_DB_Handle
             mWindowsHandle = Get_Windows_Handle(Me)
             MdiClient1.Dock = DockStyle.None

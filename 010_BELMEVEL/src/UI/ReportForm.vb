@@ -11,8 +11,21 @@ Namespace UI
         ''' <summary>Open each screen in its own window instead of reusing this one.</summary>
         Public ShowMultipleWindow As Boolean
 
+        Private WithEvents lvReports As New ListView With {.Dock = DockStyle.Fill, .View = View.List, .MultiSelect = False, .Sorting = SortOrder.Ascending}
+
+        ''' <summary>Lists every report window of the reports part (ReportsFactory opens report X as its window frmX).</summary>
         Public Sub New()
             Text = "Reports"
+            Controls.Add(lvReports)
+            For Each t As Type In GetType(BELMEVEL.Reports.ReportsFactory).Assembly.GetTypes()
+                If t.Name.StartsWith("frm") AndAlso Not t.IsAbstract AndAlso GetType(IReportForm).IsAssignableFrom(t) Then lvReports.Items.Add(t.Name.Substring(3))
+            Next
+        End Sub
+
+        ''' <summary>Opens the chosen report over its saved options (double click or Enter).</summary>
+        Private Sub lvReports_ItemActivate(ByVal sender As Object, ByVal e As EventArgs) Handles lvReports.ItemActivate
+            If lvReports.SelectedItems.Count = 0 Then Exit Sub
+            Call New BELMEVEL.Reports.ReportsFactory().ShowReport(lvReports.SelectedItems(0).Text, Nothing)
         End Sub
 
         Public Shared Property DefInstance() As ReportForm
