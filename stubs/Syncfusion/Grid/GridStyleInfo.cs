@@ -62,6 +62,8 @@ namespace Syncfusion.Windows.Forms.Grid
         public GridCellModelBase CellModel { get; set; }
         public string Format { get; set; }
         public object Tag { get; set; }
+        /// <summary>A second tag kept with the cell (stored).</summary>
+        public object TextTag { get; set; }
         public string Description { get; set; }
         /// <summary>Cell fields of the older voucher grid the excise screen was written for (stored):
         /// display format, fore/back colour as OLE colour numbers, column width, right-to-left,
