@@ -24,6 +24,9 @@ Public Class License
     ''' Members take the values 0 to 11 in declaration order, so Free is 0 and DeluxeGhanaMultiUser
     ''' is 11. Inserting or reordering members changes the number of every later one.
     ''' </summary>
+    ''' <summary>Whether the licence allows cost allocation (and batch-wise details) on vouchers.</summary>
+    Public Property CostAllocation As Boolean
+
     Public Enum eLicenseType
         Free
         Standard

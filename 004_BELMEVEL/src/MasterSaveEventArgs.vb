@@ -26,6 +26,12 @@ Public Class MasterSaveEventArgs
     Public Amount As Decimal
     Public AccountingAllocationID As Integer
     Public Success As Boolean
+    ''' <summary>A saved voucher as the voucher screens read it: its document ID, transaction ID and
+    ''' number, and the IDs of all vouchers the save wrote.</summary>
+    Public DocID As Integer
+    Public TransactionID As Integer
+    Public VoucherNumber As String
+    Public SavedIDs As New List(Of Integer)
     ''' <summary>Whether the screen's state was saved, and whether the save was the server's.</summary>
     Public SaveState As Boolean
     Public IsServerSave As Boolean

@@ -137,4 +137,6 @@ Imports BELMEVEL
     Public Property BatchAllocationList As New ObjectList(Of BatchAllocation)
     ''' <summary>The cost allocations of the line.</summary>
     Public Property AllocationList As New ObjectList(Of CostAllocation)
+    ''' <summary>The date of the line (the voucher date as of the voucher type's first date).</summary>
+    Public Property [Date] As Date
 End Class

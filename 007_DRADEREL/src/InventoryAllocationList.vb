@@ -22,9 +22,13 @@
     End Property
 
     ''' <summary>The lines, in order (a copy, so the caller may change the journal while walking it).</summary>
-    Public ReadOnly Property Values As List(Of InventoryAllocation)
+    Public ReadOnly Property Values As Dictionary(Of String, InventoryAllocation).ValueCollection
         Get
-            Return New List(Of InventoryAllocation)(Me)
+            Dim byPosition As New Dictionary(Of String, InventoryAllocation)
+            For Each ia As InventoryAllocation In Me
+                byPosition.Add(CStr(byPosition.Count), ia)
+            Next
+            Return byPosition.Values
         End Get
     End Property
 End Class

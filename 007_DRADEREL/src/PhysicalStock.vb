@@ -52,5 +52,8 @@ Public Class PhysicalStock
     Private Sub StoreCurrencyValues()
     End Sub
 #End Region
-
+    ''' <summary>The number of item lines (the index the next one gets).</summary>
+    Public Function GetLastInventoryID() As Integer
+        Return If(InventoryEntryList Is Nothing, 0, InventoryEntryList.Count)
+    End Function
 End Class

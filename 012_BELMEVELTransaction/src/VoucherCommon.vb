@@ -8,6 +8,38 @@ Namespace Global.BELMEVEL.Common
         Public Const sCredit As String = "Cr"
         Public Const sDebit As String = "Dr"
 
+        ''' <summary>The first and last day of the company's books (the current financial year).</summary>
+        Public ReadOnly Property ApplicationStartDate() As Date
+            Get
+                Return gFromDate
+            End Get
+        End Property
+        Public ReadOnly Property ApplicationEndDate() As Date
+            Get
+                Return gToDate
+            End Get
+        End Property
+
+        ''' <summary>Whether new batches get their numbers automatically.</summary>
+        Public Property IsAutoBatchNo As Boolean
+
+        ''' <summary>The features the licence allows (Nothing until a licence is read).</summary>
+        Public Property License As BELMEVEL.License
+
+        ''' <summary>Raises Activity on user activity; screens reset their idle timers on it.</summary>
+        Public ReadOnly Property ActivityManager As New BELMEVEL.Transaction.ActivityManager
+
+        ''' <summary>Opens the reports the voucher screens print.</summary>
+        Public ReadOnly Property ReportManager As New BELMEVEL.Transaction.ReportManager
+
+        ''' <summary>The status text the main window shows for the application (the open company's period).</summary>
+        Public Property ApplnStatus As String
+
+        ''' <summary>Sets the status text to the books' period.</summary>
+        Public Sub SetApplnStatus()
+            ApplnStatus = ApplicationStartDate.ToShortDateString() & " - " & ApplicationEndDate.ToShortDateString()
+        End Sub
+
         ''' <summary>The last day of next year: the filter date that leaves nothing out.</summary>
         Public ReadOnly Property LAST_DAY_NEXT_YEAR() As Date
             Get

@@ -487,7 +487,7 @@ Public Class frmPhysicalStock
 
         ' A missing effective date defaults to the voucher date and is written back into the
         ' voucher object, not just the control.
-        If CType(ovh, PhysicalStock).EffectiveDate Is Nothing Then
+        If CType(ovh, PhysicalStock).EffectiveDate = Nothing Then
             CType(ovh, PhysicalStock).EffectiveDate = CType(ovh, PhysicalStock).VoucherDate
             Me.DTP_Effectivedate.VoucherDate = CType(ovh, PhysicalStock).VoucherDate
         Else
@@ -875,5 +875,126 @@ Public Class frmPhysicalStock
     End Function
 
 #End Region
+#Region " Helpers "
 
+    ''' <summary>Messages of the physical stock screen.</summary>
+    Private NotInheritable Class CTModuleID
+        Public Const msgStockItemAlreadyInBatchExists As String = "This stock item is already entered for this batch."
+        Public Const msgPhysicalStockDeleteDetailedBatches As String = "The detailed batches of this item will be deleted. Continue?"
+    End Class
+
+    ''' <summary>The company settings the screen reads.</summary>
+    Private Enum DBSetting
+        Units
+        Amount
+    End Enum
+
+    ''' <summary>
+    ''' Keeps the physical stock voucher being entered: creates it, numbers it, hands it out by ID
+    ''' and deletes it.
+    ''' </summary>
+    Private NotInheritable Class VoucherAccess
+        Private mVoucher As PhysicalStock
+        Private mID As Integer
+
+        Public Property Voucher_Number As String = String.Empty
+
+        ''' <summary>The voucher with this ID (0 or none: the one being entered); Nothing when none.</summary>
+        Public Function CreateObject(Optional ByVal id As Integer = 0) As PhysicalStock
+            If id = 0 OrElse id = mID Then Return mVoucher
+            Return Nothing
+        End Function
+
+        Public Function Get_VoucherObject(ByVal id As Integer) As PhysicalStock
+            Return CreateObject(id)
+        End Function
+
+        ''' <summary>Starts a new, unsaved voucher.</summary>
+        Public Sub New_Temp_Voucher()
+            mVoucher = New PhysicalStock()
+            mVoucher.InventoryEntryList = New ObjectList(Of InventoryAllocation)
+            mID = 0
+            Voucher_Number = String.Empty
+        End Sub
+
+        ''' <summary>The next number of the physical stock voucher type.</summary>
+        Public Function New_VoucherNumber() As String
+            Return Global.BELMEVEL.NumberingVoucher.GetNewVoucherNumber(Today, VoucherTypes.PhysicalStock)
+        End Function
+
+        ''' <summary>Deletes the saved voucher (Vouchers row) and forgets it.</summary>
+        Public Sub DeleteVoucher()
+            If mID > 0 Then Call New DBMisc().ExecSQLQuery("DELETE FROM Vouchers WHERE VouchersID = @p0", mID)
+            mVoucher = Nothing
+            mID = 0
+        End Sub
+    End Class
+
+    Private ReadOnly objVoucher As New VoucherAccess
+    ''' <summary>The saved voucher on screen (0: a new one).</summary>
+    Private currentVoucherID As Integer
+    Private objMasterVoucher As VoucherMaster
+    Private eVoucherType As VoucherTypes = VoucherTypes.PhysicalStock
+    ''' <summary>Panels of the voucher screens this one has no place for (kept off screen).</summary>
+    Private ReadOnly pnlLowerRight As New Panel
+    Private ReadOnly pnl_AccCode As New Panel
+    ''' <summary>The godowns of the current item's batch lines (all, and those still open).</summary>
+    Private ReadOnly dtGodownName As DataTable = NewGodownTable()
+    Private ReadOnly dtGodownNameEOL As DataTable = NewGodownTable()
+
+    Private Shared Function NewGodownTable() As DataTable
+        Dim dt As New DataTable
+        dt.Columns.Add("ID", GetType(Integer))
+        dt.Columns.Add("Name", GetType(String))
+        Return dt
+    End Function
+
+    ''' <summary>Shows the message; for a Question True when the user answers Yes. A row/column puts the cursor there.</summary>
+    Private Function ShowMessageBox(ByVal type As UtilityLibrary.MessageTypes, ByVal message As String, Optional ByVal row As Integer = -1, Optional ByVal col As Integer = -1) As Boolean
+        If type = UtilityLibrary.MessageTypes.Question Then
+            Return MessageBox.Show(Me, message, Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes
+        End If
+        MessageBox.Show(Me, message, Text, MessageBoxButtons.OK, If(type = UtilityLibrary.MessageTypes.Warning, MessageBoxIcon.Warning, MessageBoxIcon.Information))
+        If row >= 0 AndAlso col >= 0 Then grd.CurrentCell.MoveTo(row + 1, col)
+        Return False
+    End Function
+
+    ''' <summary>Shows the number of item rows in the caption of the voucher number label.</summary>
+    Private Sub NoOfRowsInGridTotal(ByVal count As Integer)
+        lbl_No.Tag = count
+    End Sub
+
+    ''' <summary>Puts the cursor back on a row of the grid when the current one was removed.</summary>
+    Private Sub CheckCurrentGridRow()
+        If grd.Rows.Count = 0 Then Return
+        If grd.CurrentCell.RowIndex >= grd.Rows.Count Then grd.CurrentCell.MoveTo(grd.Rows.Count - 1, eCol.ProductName)
+    End Sub
+
+    ''' <summary>The entry of InventoryEntryList a grid row shows (each entry has one row).</summary>
+    Private Function GetProductRowIndex_SI(ByVal rowIndex As Integer) As Integer
+        Return rowIndex
+    End Function
+
+    ''' <summary>Physical stock has no totals; other voucher types recount their rows.</summary>
+    Private Sub CalculateNetTotal()
+        NoOfRowsInGridTotal(grd.Rows.Count - 1)
+    End Sub
+
+    ''' <summary>The hint under the grid: how to enter the counted stock.</summary>
+    Private Sub DisplayHelpMessage()
+        lbl_No.AccessibleDescription = "Enter the counted quantity of each item, godown and batch."
+    End Sub
+
+    ''' <summary>The date as the grid shows it; empty for no date.</summary>
+    Private Function FormatDate(ByVal d As Date) As String
+        If d = Date.MinValue Then Return String.Empty
+        Return d.ToString("dd-MM-yyyy")
+    End Function
+
+    ''' <summary>The decimals of quantities / amounts, as text.</summary>
+    Private Function GetSettings(ByVal setting As DBSetting) As String
+        Return CStr(DecimalPlaces.Amount)
+    End Function
+
+#End Region
 End Class

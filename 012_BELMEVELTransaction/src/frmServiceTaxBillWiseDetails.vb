@@ -387,4 +387,24 @@ Partial Friend Class frmServiceTaxBillwiseDetails
     Private Function ServiceTaxPayableAmount(ByVal Amount As Decimal, ByVal ServiceTax As Decimal, ByVal Cess As Decimal) As Decimal
         
     End Function
+#Region " Helpers "
+
+    ''' <summary>The saved service tax bill details (TaxBillAllocations of Company.sql).</summary>
+    Private Const sSQLSELECTS_BillTaxDetails As String = "SELECT TaxBillAllocationsID, VouchersID, Name, BillType, CreditPeriod, Amount FROM TaxBillAllocations"
+
+    Private Function GetComanData(ByVal sql As String, ByVal ParamArray values() As Object) As DataSet
+        Dim ds As New DataSet
+        ds.Tables.Add(New DBMisc().GetDataTableSQL(sql, values))
+        Return ds
+    End Function
+
+    ''' <summary>
+    ''' The pending bills of the ledger: bill name and outstanding amount of the bill allocations of
+    ''' its vouchers (BillAllocations, Vouchers of Company.sql), leaving out the voucher being altered.
+    ''' </summary>
+    Private Function PendingBillBalanceTotalByProductId(ByVal ledgerID As Integer, ByVal dRow As Integer, ByVal vouchersID As Integer) As DataTable
+        Return New DBMisc().GetDataTableSQL("SELECT b.Name, SUM(b.Amount) AS Amount FROM BillAllocations b INNER JOIN Vouchers v ON v.VouchersID = b.VouchersID WHERE v.PartyLedgerID = @p0 AND b.VouchersID <> @p1 GROUP BY b.Name HAVING SUM(b.Amount) <> 0", ledgerID, vouchersID)
+    End Function
+
+#End Region
 End Class

@@ -1311,7 +1311,7 @@ Partial Public Class frmStockJournal
         Dim BA As BatchAllocation
         If Me.InActive Then Exit Sub
 
-        Dim grddecimal As Decimal = GetQtyDecimalPlace(CType(StockJournal, IGodownInfo))
+        Dim grddecimal As Integer = GetQtyDecimalPlace(CType(StockJournal, IGodownInfo))
         Select Case colIndex
             Case CInt(STK_JRNL.Quantity)
 
@@ -1364,7 +1364,7 @@ Partial Public Class frmStockJournal
     End Sub
 
     Private Sub grd2_ValidateCellOnLostFocus(ByRef rowIndex As Int32, ByRef colIndex As Int32, ByVal value As String, ByVal ID As Integer)
-        If Me.DocumentHasNoErrors() Then
+        If Me.DocumentHasNoErrors Then
 
         End If
     End Sub
@@ -1434,5 +1434,347 @@ Partial Public Class frmStockJournal
     End Sub
 
 #End Region
+#Region " Helpers "
 
+    ''' <summary>Texts of the stock journal's messages.</summary>
+    Private NotInheritable Class Messages
+        Public Const E_NeedStockItem As String = "Select a stock item first."
+    End Class
+
+    Private Const MsgBoxPrompt_RegExp_VoucherNo As String = "The voucher number may hold only letters, digits, '/', '-' and '.'."
+    Private Const Regex_VoucherNo As String = "^[A-Za-z0-9/\-\.]*$"
+    Private Const CConst_NotApplicable As String = "Not Applicable"
+    Private Const MessageAllAllocatedtoParticularGodown As String = "is already allocated to the godown "
+    Private Const MessageSelectDifGodown As String = ". Select a different godown."
+    ''' <summary>The prefix of the code of a batch added from the allocation view.</summary>
+    Private Const sNew As String = "New"
+    Private Const VoucherTypeStockJournal As String = "Stock Journal"
+
+    ''' <summary>Set while the quantity is written back from the rate, so the cell handlers do not recompute.</summary>
+    Private aransa As Boolean
+    Private mNewBatchID As Integer
+    Private mLastActivity As Date
+    ''' <summary>The texts of grd1's current row before an allocation screen opens (BackUPValues).</summary>
+    Private mBackup As String()
+    Private ReadOnly ItemAllocationView As New ItemAllocationDialog
+    Private ReadOnly CostAllocationControl As New CostAllocationDialog
+    Private ReadOnly VoucherGodown As New VoucherGodownCheck
+
+    ''' <summary>SQL of the stock item lists (tables of Company.sql: tblStockItem, tblUnitOfMeasurements).</summary>
+    Private NotInheritable Class SQLQueries
+        Public Const GetStockItems2 As String = "SELECT s.ID, s.Name, u.sSymbol AS Unit FROM tblStockItem s LEFT JOIN tblUnitOfMeasurements u ON u.iUnitOfMeasureID = s.UnitID ORDER BY s.Name"
+        Public Const GetStockItems2NoUnit As String = "SELECT ID, Name FROM tblStockItem ORDER BY Name"
+    End Class
+
+    Private Function LoadData(ByVal sql As String) As DataTable
+        Return New DBMisc().GetDataTableSQL(sql)
+    End Function
+
+    ''' <summary>Today's date as typed into the reference number of a voucher dated outside the books.</summary>
+    Private ReadOnly Property InputDate() As String
+        Get
+            Return Today.ToString("dd-MM-yyyy")
+        End Get
+    End Property
+
+    Private Function GetGrid(ByVal bIsGrid1 As Boolean) As GridExtensions.DataEntryGrid
+        Return If(bIsGrid1, grd1, grd2)
+    End Function
+
+    ''' <summary>Drops the item line of the row from the journal.</summary>
+    Private Sub DeleteBillAllocations(ByVal bIsGrid1 As Boolean, ByVal dRow As Integer)
+        Dim code As String = GetGrid(bIsGrid1).Item(dRow, eCol.Hidden).Text
+        If String.IsNullOrEmpty(code) Then Return
+        Dim ia As InventoryAllocation = StockJournal.InventoryAllocations.Item(code.Split(Delimiter)(0))
+        If ia IsNot Nothing Then StockJournal.InventoryAllocations.Remove(ia)
+    End Sub
+
+    ''' <summary>True when grd1 has a row whose Hidden text is tag (after dRow); dRow is set to it.</summary>
+    Private Function HasRow(ByVal tag As String, Optional ByRef dRow As Integer = -1) As Boolean
+        For r As Integer = Math.Max(dRow + 1, 1) To grd1.RowCount
+            If grd1.Item(r, eCol.Hidden).Text = tag Then
+                dRow = r
+                Return True
+            End If
+        Next
+        Return False
+    End Function
+
+    ''' <summary>Sums the Amount column of the grid into the journal's total of that side.</summary>
+    Private Sub SetTotalAmountCol(ByVal bIsGrid1 As Boolean)
+        Dim grd As GridExtensions.DataEntryGrid = GetGrid(bIsGrid1)
+        Dim total As Decimal = 0
+        For r As Integer = iStartRow To grd.RowCount
+            Dim d As Decimal
+            If grd.Item(r, eCol.Hidden).Text <> V_AMOUNTROW AndAlso Decimal.TryParse(grd.Item(r, eCol.Amount).Text, d) Then total += d
+        Next
+        If bIsGrid1 Then StockJournal.DrTotal = total Else StockJournal.CrTotal = total
+    End Sub
+
+    ''' <summary>Adds the amount row at the end of grd1 when it has none.</summary>
+    Private Sub InsertFinalRowsInGrid1()
+        If HasRow(V_AMOUNTROW) Then Return
+        grd1.RowCount += 1
+        grd1.Item(grd1.RowCount, eCol.Hidden).Text = V_AMOUNTROW
+    End Sub
+
+    Private Sub BackUPValues()
+        Dim r As Integer = grd1.CurrentCell.RowIndex
+        ReDim mBackup(grd1.ColCount)
+        For c As Integer = 0 To grd1.ColCount
+            mBackup(c) = grd1.Item(r, c).Text
+        Next
+    End Sub
+
+    ''' <summary>Points the allocation view at the item line's godown and grid row.</summary>
+    Private Sub GetStockItemAllocationChildControls(ByVal IA As InventoryAllocation, ByVal sGodownID As String, ByVal dRow As Integer)
+        ItemAllocationView.GodownCode = If(IA.Godown Is Nothing, sGodownID, IA.Godown.Code)
+        ItemAllocationView.Row = dRow
+    End Sub
+
+    Private Function GetNewBatchID() As Integer
+        mNewBatchID += 1
+        Return mNewBatchID
+    End Function
+
+    ''' <summary>Shows the godowns of the row's item; False when none was chosen.</summary>
+    Private Function DisplayItemAllocation(ByVal grd As GridExtensions.DataEntryGrid, ByVal dRow As Integer) As Boolean
+        Dim IA As InventoryAllocation = GetInventoryObject(dRow, grd)
+        If IA Is Nothing OrElse IA.StockItem Is Nothing Then Return False
+        If Not ItemAllocationView.DisplayGodowns(IA.StockItem, dtItemName) Then Return False
+        IA.Godown = New GodownInfo(CInt(ItemAllocationView.SelectedValue), ItemAllocationView.SelectedText)
+        grd.Item(dRow, eCol.Godown).Text = ItemAllocationView.SelectedText
+        Return True
+    End Function
+
+    ''' <summary>Puts a new number into the voucher (bNew, or none yet) and the number box.</summary>
+    Private Sub GetVoucherNumber(ByVal bNew As Boolean)
+        If bNew OrElse String.IsNullOrEmpty(Document.VoucherNumber) Then
+            Document.VoucherNumber = GetNewVoucherNumber(DTP_VoucherDate.Value, Document.VoucherTypeID)
+        End If
+        txtVoucherNo.Text = Document.VoucherNumber
+    End Sub
+
+    Private Function MatchRegex(ByVal prompt As String, ByVal pattern As String, ByVal text As String) As Boolean
+        Return System.Text.RegularExpressions.Regex.IsMatch(If(text, String.Empty), pattern)
+    End Function
+
+    ''' <summary>Notes the time of the user's last activity.</summary>
+    Private Sub ResetTimer(ByVal sender As Object, ByVal e As EventArgs)
+        mLastActivity = Now
+    End Sub
+
+    ''' <summary>Recomputes both sides' totals after the currency factor changed.</summary>
+    Private Sub ChangeCurrencyFactor()
+        SetTotalAmountCol(True)
+        SetTotalAmountCol(False)
+    End Sub
+
+    ''' <summary>Where the item line stands in grd2: its last row and its number of batch rows.</summary>
+    Private Function SetStockJournalValue(ByVal ia As InventoryAllocation) As SmartList.BatchAllocation
+        Dim sb As New SmartList.BatchAllocation
+        sb.Count = ia.BatchAllocations.Count
+        For r As Integer = 1 To grd2.RowCount
+            If grd2.Item(r, eCol.Godown).Tag IsNot Nothing AndAlso CStr(grd2.Item(r, eCol.Godown).Tag) = ia.Code Then sb.RecordIndex = r
+        Next
+        Return sb
+    End Function
+
+    ''' <summary>The godown name of the item lines (the journal's godown when they have none).</summary>
+    Private Sub GetInventoryGodown(ByVal list As InventoryAllocationList, ByRef godownName As String, ByVal i As Integer, ByVal voucherType As String)
+        godownName = String.Empty
+        For Each ia As InventoryAllocation In list
+            If ia.Godown IsNot Nothing Then godownName = ia.Godown.Name
+        Next
+        If StockJournal.Godown IsNot Nothing AndAlso godownName = String.Empty Then godownName = StockJournal.Godown.Name
+    End Sub
+
+    ''' <summary>The godowns (tblGodown of Company.sql) as ID, Name and ParticularsType rows.</summary>
+    Private Function PrepareGodownBatchtable7(ByVal withBatches As Boolean, ByVal inward As Boolean, ByVal stockItemID As Integer) As DataTable
+        Dim dt As DataTable = New DBMisc().GetDataTableSQL("SELECT ID, Name FROM tblGodown ORDER BY Name")
+        dt.Columns.Add("ParticularsType", GetType(Integer))
+        For Each r As DataRow In dt.Rows
+            r("ParticularsType") = DRADEREL.eParticulars.IsGodown
+        Next
+        Return dt
+    End Function
+
+    ''' <summary>Writes the total into the grid's last (amount) row.</summary>
+    Private Sub AttachFooter(ByVal grd As GridExtensions.DataEntryGrid, ByVal total As Decimal)
+        If grd.RowCount < 1 Then Return
+        grd.Item(grd.RowCount, eCol.Amount).Text = total.ToString("0.00")
+    End Sub
+
+    ''' <summary>The reference is typed in capitals while Caps Lock is on.</summary>
+    Private Sub SetCAPSlocking()
+        txt_ReferenceNo.CharacterCasing = If(Control.IsKeyLocked(Keys.CapsLock), CharacterCasing.Upper, CharacterCasing.Normal)
+    End Sub
+
+    ''' <summary>Recomputes and shows both sides' totals.</summary>
+    Private Sub RefreshTransactionPL()
+        SetTotalAmountCol(True)
+        SetTotalAmountCol(False)
+        AttachFooter(grd1, StockJournal.DrTotal)
+        AttachFooter(grd2, StockJournal.CrTotal)
+    End Sub
+
+    ''' <summary>Quantity decimals. Guess: two, as for amounts (no per-godown setting is kept).</summary>
+    Private Function GetQtyDecimalPlace(Optional ByVal info As IGodownInfo = Nothing) As Integer
+        Return DecimalPlaces.Amount
+    End Function
+
+    ''' <summary>Writes the item line's item (name and tag) into the grid cell.</summary>
+    Private Sub SetGridCellValue(ByVal col As Integer, ByVal dRow As Integer, ByVal bIsHeader As Boolean, ByVal IA As InventoryAllocation, ByVal grd As GridExtensions.DataEntryGrid)
+        grd.Item(dRow, col).Tag = IA.StockItem
+        grd.Item(dRow, col).Text = If(IA.StockItem Is Nothing, String.Empty, IA.StockItem.Name)
+    End Sub
+
+    ''' <summary>A line that is no stock item has no godown: its godown cell is cleared.</summary>
+    Private Sub UpdateGodownList(ByVal isStockItem As Boolean, ByVal grd As GridExtensions.DataEntryGrid, ByVal productCol As Integer, ByVal godownCol As Integer)
+        If Not isStockItem Then grd.Item(grd.CurrentCell.RowIndex, godownCol).Text = String.Empty
+    End Sub
+
+    Private Sub DeleteItemsRows(ByVal dRow As Integer, ByVal bIsGrid1 As Boolean)
+        DeleteRows(bIsGrid1, dRow + 1, dRow + 1)
+    End Sub
+
+    ''' <summary>Writes the item line of the row back into the grid's columns.</summary>
+    Private Sub FillGridColsFromRowObject(ByVal dRow As Integer, ByVal bIsGrid1 As Boolean)
+        Dim grd As GridExtensions.DataEntryGrid = GetGrid(bIsGrid1)
+        Dim IA As InventoryAllocation = GetInventoryObject(dRow, grd)
+        If IA Is Nothing Then Return
+        SetGridCellValue(eCol.ProductName, dRow, False, IA, grd)
+        grd.Item(dRow, eCol.Quantity).Text = IA.ActualQty.ToString()
+        grd.Item(dRow, eCol.Amount).Text = IA.Amount.ToString()
+    End Sub
+
+    ''' <summary>Redraws the grid after rows were removed above dRow.</summary>
+    Private Sub ShiftGridRows(ByVal dRow As Integer, ByVal bIsGrid1 As Boolean)
+        GetGrid(bIsGrid1).Refresh()
+    End Sub
+
+    ''' <summary>Drops the item lines whose rows were deleted.</summary>
+    Private Sub CleanAllocations()
+        StockJournal.InventoryAllocations.RemoveAll(Function(ia) ia.IsDeleted)
+    End Sub
+
+    ''' <summary>Opens the allocation screen of the row's item line; False when it was cancelled.</summary>
+    Private Function DisplayInventoryAllocation(ByVal dRow As Integer, ByVal bIsGrid1 As Boolean, ByVal qty As Decimal, ByVal amount As Decimal, ByVal mode As Integer) As Boolean
+        Return DisplayItemAllocation(GetGrid(bIsGrid1), dRow)
+    End Function
+
+    ''' <summary>True when no voucher class (or "Not Applicable") is chosen.</summary>
+    Private Function IsVoucherClassNA() As Boolean
+        Return Cbo_VoucherClass.SelectedIndex < 0 OrElse Cbo_VoucherClass.Text.Trim = CConst_NotApplicable
+    End Function
+
+    ''' <summary>The STK_JRNL number of a grid column (item, quantity, amount); the column itself otherwise.</summary>
+    Private Function GetGridColIndex(ByVal grd As GridExtensions.DataEntryGrid, ByVal col As Integer) As Integer
+        Select Case col
+            Case eCol.ProductName : Return STK_JRNL.ItemName
+            Case eCol.Quantity : Return STK_JRNL.Quantity
+            Case eCol.Amount : Return STK_JRNL.Amount
+            Case Else : Return col
+        End Select
+    End Function
+
+    ''' <summary>Widens the column to its header text.</summary>
+    Private Sub SetCaptionLength(ByVal grd As GridExtensions.DataEntryGrid, ByVal col As Integer)
+        Dim w As Integer = TextRenderer.MeasureText(grd.Item(0, col).Text, grd.Font).Width + 8
+        If grd.ColWidths(col) < w Then grd.ColWidths(col) = w
+    End Sub
+
+    Private Sub ShowError(ByVal message As String)
+        ShowErrorMsgBox(message)
+    End Sub
+
+    ''' <summary>Totals the grid's amounts into its last row.</summary>
+    Private Sub GrandTotal(ByVal grd As GridExtensions.DataEntryGrid, ByVal totalCol As Integer, ByVal qtyCol As Integer, ByVal amountCol As Integer)
+        SetTotalAmountCol(grd Is grd1)
+        AttachFooter(grd, If(grd Is grd1, StockJournal.DrTotal, StockJournal.CrTotal))
+    End Sub
+
+    ''' <summary>
+    ''' Refuses a line without an item or with no quantity. Guess: the closing stock is not compared.
+    ''' </summary>
+    Private Function ValidateStock(ByVal godown As String, ByVal bInward As Boolean, ByVal item As StockItemInfo, ByVal qty As Decimal, ByVal IA As InventoryAllocation) As Boolean
+        If item Is Nothing OrElse qty <= 0 Then
+            ShowErrorMsgBox(Messages.E_NeedStockItem)
+            Return False
+        End If
+        Return True
+    End Function
+
+    ''' <summary>The optional / post-dated choice changed: the voucher has unsaved changes.</summary>
+    Private Sub Save_OptionalPostDated()
+        Document.IsSaved = False
+    End Sub
+
+#End Region
+#Region " Helpers of the item cell "
+
+    Private Const MsgBoxPrompt_RegExp_Number As String = "Enter a number."
+    Private Const Regex_Number As String = "^-?[0-9]*\.?[0-9]*$"
+    Private Const MessageNotNumeric As String = " must be a number."
+    ''' <summary>The item cell's answer when the item did not change (set False once a new item is taken).</summary>
+    Private bstockJournal As Boolean = True
+    ''' <summary>Rows of the other grid waiting to be filled (Nothing: none).</summary>
+    Private EmptyRowIndex As List(Of Integer)
+    ''' <summary>The columns copied into the other grid's second row.</summary>
+    Private dColumnNames As Integer() = {eCol.Godown, eCol.Batch}
+
+    ''' <summary>
+    ''' True when the item entered in the row (iID) differs from the row's line: the old line and
+    ''' its rows below are then removed.
+    ''' </summary>
+    Private Function ValidateItemIDandDeleteChildRows(ByVal dRow As Integer, ByVal iID As Integer, ByVal bIsGrid1 As Boolean, ByVal voucherType As String, ByVal bCostNeeded As Boolean, ByVal bIsInward As Boolean, ByVal bDelete As Boolean) As Boolean
+        Dim IA As InventoryAllocation = GetInventoryObject(dRow, GetGrid(bIsGrid1))
+        If IA IsNot Nothing AndAlso IA.StockItem IsNot Nothing AndAlso IA.StockItem.ID = iID Then Return False
+        If IA IsNot Nothing AndAlso bDelete Then DeleteRowsIfItemChanged(dRow, bIsGrid1)
+        Return True
+    End Function
+
+    ''' <summary>Notes which grid the user works in.</summary>
+    Private Sub LogAction(ByVal grd As GridExtensions.DataEntryGrid)
+        ActiveGrid = grd.Name
+    End Sub
+
+    ''' <summary>Takes the item of the row into a new line of the journal; False when the cell holds no item.</summary>
+    Private Function GetStockJournalDetails(ByVal grd As GridExtensions.DataEntryGrid, ByVal dRow As Integer, ByVal dCol As Integer, ByVal sValue As String) As Boolean
+        If String.IsNullOrEmpty(sValue) Then Return False
+        Dim IA As New InventoryAllocation()
+        IA.Code = CStr(Math.Round(Now.ToOADate * 100000))
+        IA.StockItem = New StockItemInfo() With {.Name = sValue}
+        Dim id As Integer
+        If grd.Item(dRow, eCol.ProductName).Tag IsNot Nothing AndAlso Integer.TryParse(CStr(grd.Item(dRow, eCol.ProductName).Tag), id) Then IA.StockItem.ID = id
+        StockJournal.InventoryAllocations.Add(IA)
+        grd.Item(dRow, eCol.Hidden).Text = IA.Code
+        Return True
+    End Function
+
+    ''' <summary>Copies the item row into the other grid at row.</summary>
+    Private Sub PasteFirstRowDetails(ByVal row As Integer, ByVal grd As GridExtensions.DataEntryGrid, ByVal count As Integer)
+        If grd.RowCount < row Then grd.RowCount = row
+        grd.Item(row, eCol.Hidden).Text = grd1.Item(row - 1, eCol.Hidden).Text
+    End Sub
+
+    ''' <summary>Copies the given columns of the item's second row into the other grid.</summary>
+    Private Sub PasteSecondRowDetails(ByVal dColumnNames As Integer(), ByVal Row As Integer, ByVal GrdClassName As GridExtensions.DataEntryGrid)
+        If GrdClassName.RowCount < Row Then GrdClassName.RowCount = Row
+        For Each c As Integer In dColumnNames
+            GrdClassName.Item(Row, c).Text = grd1.Item(Row, c).Text
+        Next
+    End Sub
+
+    ''' <summary>True when the row has an item before a quantity or rate is typed.</summary>
+    Private Function CheckGridValuesEntered(ByVal dRow As Integer, ByVal dCol As Integer, ByVal sValue As String) As Boolean
+        Return Not String.IsNullOrEmpty(grd1.Item(dRow, eCol.Hidden).Text)
+    End Function
+
+    ''' <summary>Date.Compare of the two dates (negative: d1 earlier).</summary>
+    Private Function DateCompare(ByVal d1 As Date, ByVal d2 As Date) As Integer
+        Return Date.Compare(d1.Date, d2.Date)
+    End Function
+
+#End Region
 End Class
