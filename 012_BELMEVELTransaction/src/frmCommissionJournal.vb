@@ -29,6 +29,51 @@ Public Class frmCommissionJournal
     ' no-entry case; IsModified tells unsaved changes.
     Private activeGrid As Control
     Private _DetailLoaded As Boolean
+    ''' <summary>The screen's window id.</summary>
+    Private Const frmWindowID As String = "frmCommissionJournal"
+
+    ''' <summary>The commission journal vouchers saved so far, by number (for the next number).</summary>
+    Private ReadOnly Property LedgerPostings() As List(Of LedgerPosting)
+        Get
+            Dim l As New List(Of LedgerPosting)
+            Dim dt As DataTable = New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT VoucherNumber FROM Vouchers WHERE VoucherTypesID = @p0", VoucherTypeID)
+            If dt IsNot Nothing Then
+                For Each r As DataRow In dt.Rows
+                    If IsNumeric(r(0)) Then l.Add(New LedgerPosting With {.VoucherNo = CInt(r(0))})
+                Next
+            End If
+            If l.Count = 0 Then l.Add(New LedgerPosting)
+            Return l
+        End Get
+    End Property
+
+    ''' <summary>Guess: the ledgers commission is booked to (expense ledgers), as the expense combo lists them.</summary>
+    Private ReadOnly Property ExpenseLedgers() As DataTable
+        Get
+            Return Common.LedgerC()
+        End Get
+    End Property
+
+    ''' <summary>The ledgers, looked up by id for their balances.</summary>
+    Private ReadOnly Ledgers As New Masters.LedgerView()
+
+    ''' <summary>The commission journal being entered.</summary>
+    Private ReadOnly Property XE() As CommissionJournal
+        Get
+            Return TryCast(MyBase.IVoucher, CommissionJournal)
+        End Get
+    End Property
+
+    ''' <summary>A new voucher starts with no grid row changed.</summary>
+    Private Sub ResetEventArgs()
+        _RowChanged = False
+    End Sub
+
+    ''' <summary>A ledger combo's choice changed: the label beside it shows the ledger's current balance.</summary>
+    Private Sub OnSelectedValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If sender Is cboExpenseLedger Then SetCurBalanceOfLedgerCombo(CInt(cboExpenseLedger.SelectedValue), lblDrLedgerCurrentBalance)
+        If sender Is cboAgentName Then SetCurBalanceOfLedgerCombo(CInt(cboAgentName.SelectedValue), lblAgentCurrentBalance)
+    End Sub
     Private _IsFirstTime As Boolean = True
     Private _RowChanged As Boolean
     Private _FillActive As Boolean = True
@@ -155,9 +200,9 @@ Public Class frmCommissionJournal
     ''' list when it is selected.
     ''' </summary>
     Private Sub DisplayCurrencyForm()
-        Dim frmCur As frmCurrency
+        Dim frmCur As Masters.frmCurrency
         If Not cboCurrency.IsInEditMode Then
-            frmCur = New frmCurrency()
+            frmCur = New Masters.frmCurrency()
             If frmCur.ShowModuleDialog() = DialogResult.OK Then
                 cboCurrency.Focus()
 
@@ -206,7 +251,7 @@ Public Class frmCommissionJournal
                 ' If User presses, Escape button after VchNo like 5, then use 5 again instead of using SQL's max. 
                 ' In short, if user types a no and press escape, then look for that no again, else go for MAX.
                 Dim sTempVoucherNo As Integer = (From o In LedgerPostings Select o.VoucherNo).Max
-                Dim IVoucherNo As Integer = CInt(MyBase.IVoucher.VoucherNo)
+                Dim IVoucherNo As Integer = CInt(MyBase.IVoucher.VoucherNumber)
                 MyBase.IVoucher = GetObject("Commission Journal")
             End If
         End If
@@ -460,7 +505,7 @@ Public Class frmCommissionJournal
         Common.Log("Receipt", "Added", True)
 
         MyBase.ISavedVoucher(voucher.ID)
-        Common.ISavedVoucherHelper(ENUM_VOUCHER_TYPES.CommissionJournal, voucher.VoucherNo)
+        Common.ISavedVoucherHelper(ENUM_VOUCHER_TYPES.CommissionJournal, voucher.VoucherNumber)
 
     End Sub
 #End Region
@@ -474,7 +519,7 @@ Public Class frmCommissionJournal
     Private Sub SetCurBalanceOfLedgerCombo(ByVal ID As Integer, ByVal lbl As Label)
 
         Dim CurrentBalance As Double
-        Dim Ledger As DRADEREL.Ledger = Ledgers.Find(ID)
+        Dim Ledger As Masters.Ledger = Ledgers.Find(ID)
         If Ledger IsNot Nothing Then
 
 

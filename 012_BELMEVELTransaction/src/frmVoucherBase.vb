@@ -61,8 +61,6 @@ Public Class frmVoucherBase
     Protected GroupList As String()
     Protected ListSP As String = String.Empty
     Protected ListSPParams As FilterParam()
-    ''' <summary>The kind of voucher the screen enters.</summary>
-    Protected VoucherType As VoucherTypes
     Protected SaveMasterTime As Boolean = True
     Protected PageSignature As String = String.Empty
     Protected IsChildForm As Boolean
@@ -125,6 +123,17 @@ Public Class frmVoucherBase
     ''' <summary>Moves the cursor to the control (Enter on a header field goes on to the grid).</summary>
     Protected Sub MoveCursor(ByVal target As Control)
         If target IsNot Nothing AndAlso target.CanFocus Then target.Focus()
+    End Sub
+
+    ''' <summary>A voucher screen for the voucher type (by id).</summary>
+    Public Sub New(ByVal iVoucherTypeID As Integer)
+        Me.New()
+        VoucherTypeID = iVoucherTypeID
+    End Sub
+
+    ''' <summary>A voucher screen for the voucher type (by abbreviation and id).</summary>
+    Public Sub New(ByVal sVoucherTypeAbbr As String, ByVal iVoucherTypeID As Integer)
+        Me.New(iVoucherTypeID)
     End Sub
 
     Public Sub New()
@@ -302,6 +311,46 @@ Public Class frmVoucherBase
     Protected Function GetAccountBookInfoObject(ByVal accountBookID As Integer, ByVal formID As Integer, ByVal owner As Form) As AccountBook
         Return New AccountBook With {.ID = accountBookID, .FormID = formID}
     End Function
+
+    ''' <summary>The look of the screen (font and colours the designers set).</summary>
+    Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
+    ''' <summary>The shortcut key manager of the screen and whether its shortcuts are on (stored).</summary>
+    Public Property ShortcutKeyManager1 As Object
+    Public Property ShortcutsEnabled As Boolean = True
+
+    ''' <summary>The company's features changed: the screen shows or hides what depends on them (refreshes itself).</summary>
+    Public Overridable Sub FeaturesChanged()
+        Me.Refresh()
+    End Sub
+
+    ''' <summary>The attachment chosen on the screen (0 when none).</summary>
+    Protected AttachmentID As Integer
+
+    ''' <summary>Hands the attachment chosen on the screen to the voucher being saved.</summary>
+    Protected Sub SetAttachmentIDOnVoucher()
+        If Document IsNot Nothing Then Document.AttachmentId = AttachmentID
+    End Sub
+
+    ''' <summary>
+    ''' Writes the voucher's master row (type, date, the number in numberColumn of the row the
+    ''' screen filled, when it has one) and reports the save (OnMasterSave) with the new id.
+    ''' </summary>
+    Protected Sub SaveMaster(ByVal numberColumn As String, ByVal dt As DataTable)
+        Dim number As String = Nothing
+        If dt IsNot Nothing AndAlso dt.Rows.Count > 0 AndAlso dt.Columns.Contains(numberColumn) Then number = CStr(dt.Rows(0)(numberColumn) & "")
+        BeginTrans()
+        Try
+            If Not InsertVoucherMaster(VoucherTypeID, StartDateTime, 0, , number) Then
+                RollbackTrans()
+                Exit Sub
+            End If
+            CommitTrans()
+        Catch
+            RollbackTrans()
+            Throw
+        End Try
+        OnMasterSave(New MasterSaveEventArgs With {.VouchersID = VouchersID, .Success = True})
+    End Sub
 
     ''' <summary>Add while a new voucher is entered, Edit once it has an id.</summary>
     Protected ReadOnly Property FormEditMode() As Editmode

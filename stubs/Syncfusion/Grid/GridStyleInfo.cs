@@ -54,7 +54,7 @@ namespace Syncfusion.Windows.Forms.Grid
             }
             set { cellValue = value; formattedText = null; Changed(); }
         }
-        public Type CellValueType { get; set; }
+        public GridCellValueType CellValueType { get; set; }
         public string CellType { get; set; }
         /// <summary>The control that edits a text cell (stored).</summary>
         public GridTextControlType ControlType { get; set; }
@@ -69,6 +69,8 @@ namespace Syncfusion.Windows.Forms.Grid
         /// display format, fore/back colour as OLE colour numbers, column width, right-to-left,
         /// validated mark, and the ledger id / amount the cell stands for.</summary>
         public int CellVDF { get; set; }
+        /// <summary>How the cell is drawn (stored).</summary>
+        public GridCellAppearance CellAppearance { get; set; }
         public int CellFGC { get; set; }
         public int CellBKC { get; set; }
         public int ColWidth { get; set; }
