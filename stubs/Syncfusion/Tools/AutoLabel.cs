@@ -5,8 +5,11 @@ using System.Windows.Forms;
 
 namespace Syncfusion.Windows.Forms.Tools
 {
-    public class AutoLabel : Label
+    public class AutoLabel : Label, System.ComponentModel.ISupportInitialize
     {
+        /// <summary>Designer batch initialisation (nothing to defer here).</summary>
+        public void BeginInit() { }
+        public void EndInit() { }
         public bool Tracking { get; set; }
         public bool ModifyFontStyleByCulture { get; set; }
         public Size BeforeTouchSize { get; set; }

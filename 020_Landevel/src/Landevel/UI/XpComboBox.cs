@@ -13,8 +13,12 @@ namespace Landevel.UI
     /// FillFromQuery), DevExpress-style Properties (Items, Sorted, TextEditStyle, DropDownRows,
     /// NullText) and a PrefixUpDown navigator.
     /// </summary>
-    public class XpComboBox : ComboBox
+    public class XpComboBox : ComboBox, System.ComponentModel.ISupportInitialize
     {
+        /// <summary>Designer batch initialisation (nothing to defer).</summary>
+        public void BeginInit() { }
+        public void EndInit() { }
+
         private readonly RepositoryItemComboBox properties = new RepositoryItemComboBox();
         private XpUpDown prefixUpDown;
 
