@@ -23,7 +23,7 @@ namespace GridExtensions
         public bool AutoScroll { get; set; }
         public bool PrintWithBestFit { get; set; }
         /// <summary>How the cells look (stored).</summary>
-        public GridCellAppearance CellAppearance { get; } = new GridCellAppearance();
+        public GridCellLooks CellAppearance { get; } = new GridCellLooks();
         /// <summary>How cell values and row heights are given (stored).</summary>
         public Syncfusion.Styles.AppearanceValueType CellValueType { get; set; }
         public Syncfusion.Windows.Forms.Grid.GridSizeType RowHeightType { get; set; }
