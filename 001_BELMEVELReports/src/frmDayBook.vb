@@ -57,6 +57,14 @@ Public Class frmDayBook
     End Sub
 
     Private Sub MakeColumns()
+        grd.ColCount = ECOL.CR_AMOUNT
+        grd.RowCount = 1
+        grd.Alpha(0, ECOL.VDate) = "Date"
+        grd.Alpha(0, ECOL.PARTICULARS) = "Particulars"
+        grd.Alpha(0, ECOL.VType) = "Vch Type"
+        grd.Alpha(0, ECOL.VNo) = "Vch No."
+        grd.Alpha(0, ECOL.DR_AMOUNT) = "Debit Amount"
+        grd.Alpha(0, ECOL.CR_AMOUNT) = "Credit Amount"
     End Sub
 
     Private Sub PutColorLine()
@@ -100,6 +108,11 @@ Public Class frmDayBook
     End Sub
 
     Private Sub FillGrandTotal(ByVal VoucherData As VoucherData)
+        grdGT.ColCount = ECOL.CR_AMOUNT
+        grdGT.RowCount = 1
+        grdGT.Alpha(0, ECOL.PARTICULARS) = "Grand Total"
+        grdGT.Float(0, ECOL.DR_AMOUNT) = VoucherData.AmountDrTotal
+        grdGT.Float(0, ECOL.CR_AMOUNT) = VoucherData.AmountCrTotal
     End Sub
 
     ''' <summary>
@@ -107,6 +120,17 @@ Public Class frmDayBook
     ''' stopped.
     ''' </summary>
     Private Sub FillVouchers(ByRef datarow As Integer, ByVal vrs As VoucherRowCollection)
+        grd.RowCount = datarow + vrs.Count
+        For Each vr As IVoucherRow In vrs
+            grd.Integer(datarow, ECOL.ID) = vr.VoucherID
+            grd.Date(datarow, ECOL.VDate) = vr.VoucherDate
+            grd.Alpha(datarow, ECOL.PARTICULARS) = vr.Particulars
+            grd.Alpha(datarow, ECOL.VType) = vr.Abbr
+            grd.Alpha(datarow, ECOL.VNo) = vr.VoucherNo
+            grd.Float(datarow, ECOL.DR_AMOUNT) = vr.AmountDr
+            grd.Float(datarow, ECOL.CR_AMOUNT) = vr.AmountCr
+            datarow += 1
+        Next
     End Sub
 
     ''' <summary>
@@ -134,7 +158,14 @@ Public Class frmDayBook
     Private Sub grd_CellDoubleClick(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.Grid.GridCellClickEventArgs)
     End Sub
 
-    Public Sub RefreshReport(ByVal sender As Object)
+    Public Overrides Sub RefreshReport(ByVal sender As Object)
+        Dim data As Collection.DayBook.Data = CType(New DayBookData(DisplayOptions).GetData(), Collection.DayBook.Data)
+        MakeColumns()
+        Dim dataRow As Integer = 1
+        For Each vd As VoucherData In data.VoucherData
+            FillVouchers(dataRow, vd.VoucherRows)
+            FillGrandTotal(vd)
+        Next
     End Sub
 
     ''' <summary>
@@ -159,20 +190,24 @@ Public Class frmDayBook
     ''' A call with no argument or with a String binds to this overload. Any other argument type
     ''' binds to the Object overload below.
     ''' </summary>
-    Public Sub SetParam(Optional ByVal fileName As String = "")
+    Public Overrides Sub SetParam(Optional ByVal fileName As String = "")
+        SetParam(New ParamDayBook With {.FromDate = Today, .ToDate = Today})
     End Sub
 
-    Public Sub SetParam(ByVal Options As Object)
+    Public Overrides Sub SetParam(ByVal Options As Object)
+        MyBase.SetParam(Options)
+        DisplayOptions = CType(Options, ParamDayBook)
     End Sub
 
     Public Sub ResizeToFit()
     End Sub
 
-    Public Sub UpdateReport()
+    Public Overrides Sub UpdateReport()
+        RefreshReport(Me)
     End Sub
 
-    Public Function GetReportTitle() As String
-        Return Nothing
+    Public Overrides Function GetReportTitle() As String
+        Return "Day Book"
     End Function
 
     Public Function GetDateRange() As String
@@ -183,8 +218,8 @@ Public Class frmDayBook
         Return Nothing
     End Function
 
-    Public Function GetGrids() As Syncfusion.Windows.Forms.Grid.GridControl()
-        Return Nothing
+    Public Overrides Function GetGrids() As Syncfusion.Windows.Forms.Grid.GridControl()
+        Return New Syncfusion.Windows.Forms.Grid.GridControl() {grd, grdGT}
     End Function
 
     Private Sub grd_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
