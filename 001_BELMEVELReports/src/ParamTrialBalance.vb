@@ -70,260 +70,260 @@ Public Class ParamTrialBalance
 
 	Public Property Period() As ENUM_PERIOD Implements IParamTrialBalance.Period
 		Get
-
+			Return mPeriod
 		End Get
 		Set(ByVal Value As ENUM_PERIOD)
-
+			mPeriod = Value
 		End Set
 	End Property
 
 	Public Property ParentGroupID() As Int32 Implements IParamTrialBalance.ParentGroupID
 		Get
-
+			Return mParentGroupID
 		End Get
 		Set(ByVal Value As Int32)
-
+			mParentGroupID = Value
 		End Set
 	End Property
 
 	Public Property BudgetID() As Integer Implements IParamTrialBalance.BudgetID
 		Get
-
+			Return mBudgetID
 		End Get
 		Set(ByVal Value As Integer)
-
+			mBudgetID = Value
 		End Set
 	End Property
 
 	Public Property SortingMethod() As ESORT_TRIALBALANCE Implements IParamTrialBalance.SortingMethod
 		Get
-
+			Return mSortingMethod
 		End Get
 		Set(ByVal Value As ESORT_TRIALBALANCE)
-
+			mSortingMethod = Value
 		End Set
 	End Property
 	Public Property IsCashBankBook() As Boolean Implements IParamTrialBalance.IsCashBankBook
 		Get
-
+			Return mIsCashBankBook
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mIsCashBankBook = Value
 		End Set
 	End Property
 
 	Public Property IsPrimeGroup() As Boolean Implements IParamTrialBalance.IsPrimeGroup
 		Get
-
+			Return mIsPrimeGroup
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mIsPrimeGroup = Value
 		End Set
 	End Property
 
 	Public Property ShowBudget() As Boolean Implements IParamTrialBalance.ShowBudget
 		Get
-
+			Return mShowBudget
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mShowBudget = Value
 		End Set
 	End Property
 
 	Public Property IsNegative() As Boolean Implements IParamTrialBalance.IsNegative
 		Get
-
+			Return mIsNegative
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mIsNegative = Value
 		End Set
 	End Property
 	Public Property IsCashFlowDr() As Boolean Implements IParamTrialBalance.IsCashFlowDr
 		Get
-
+			Return mIsCashFlowDr
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mIsCashFlowDr = Value
 		End Set
 	End Property
 
 	Public Property IsCashFlowCr() As Boolean Implements IParamTrialBalance.IsCashFlowCr
 		Get
-
+			Return mIsCashFlowCr
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mIsCashFlowCr = Value
 		End Set
 	End Property
 
 	Public Property IsFundFlow() As Boolean Implements IParamTrialBalance.IsFundFlow
 		Get
-
+			Return mIsFundFlow
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mIsFundFlow = Value
 		End Set
 	End Property
 
 	Public Property IsOutstanding() As Boolean Implements IParamTrialBalance.IsOutstanding
 		Get
-
+			Return mIsOutstanding
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mIsOutstanding = Value
 		End Set
 	End Property
 
 	Public Property FromGroupSummary() As Boolean Implements IParamTrialBalance.FromGroupSummary
 		Get
-
+			Return mFromGroupSummary
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mFromGroupSummary = Value
 		End Set
 	End Property
 
 	Public Property FromTrialBalance() As Boolean Implements IParamTrialBalance.FromTrialBalance
 		Get
-
+			Return mFromTrialBalance
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mFromTrialBalance = Value
 		End Set
 	End Property
 
 	Public Property FromBalanceSheet() As Boolean Implements IParamTrialBalance.FromBalanceSheet
 		Get
-
+			Return mFromBalanceSheet
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mFromBalanceSheet = Value
 		End Set
 	End Property
 
 	Public Property FromCashFlow() As Boolean Implements IParamTrialBalance.FromCashFlow
 		Get
-
+			Return mFromCashFlow
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mFromCashFlow = Value
 		End Set
 	End Property
 
 	Public Property FromFundFlow() As Boolean Implements IParamTrialBalance.FromFundFlow
 		Get
-
+			Return mFromFundFlow
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mFromFundFlow = Value
 		End Set
 	End Property
 
 	Public Property FromProfitLoss() As Boolean Implements IParamTrialBalance.FromProfitLoss
 		Get
-
+			Return mFromProfitLoss
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mFromProfitLoss = Value
 		End Set
 	End Property
 
 	Public Property IsPending() As Boolean Implements IParamTrialBalance.IsPending
 		Get
-
+			Return mIsPending
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mIsPending = Value
 		End Set
 	End Property
 
 	Public Property ShowPercent() As Boolean Implements IParamTrialBalance.ShowPercent
 		Get
-
+			Return mShowPercent
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mShowPercent = Value
 		End Set
 	End Property
 
 	Public Property IsForexGainLoss() As Boolean Implements IParamTrialBalance.IsForexGainLoss
 		Get
-
+			Return mIsForexGainLoss
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mIsForexGainLoss = Value
 		End Set
 	End Property
 
 	Public Property ShowOpeningBal() As Boolean Implements IParamTrialBalance.ShowOpeningBal
 		Get
-
+			Return mShowOpeningBal
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mShowOpeningBal = Value
 		End Set
 	End Property
 
 	Public Property ShowClosingBal() As Boolean Implements IParamTrialBalance.ShowClosingBal
 		Get
-
+			Return mShowClosingBal
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mShowClosingBal = Value
 		End Set
 	End Property
 
 	Public Property ShowTrans() As Boolean Implements IParamTrialBalance.ShowTrans
 		Get
-
+			Return mShowTrans
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mShowTrans = Value
 		End Set
 	End Property
 
 	Public Property ShowNettTrans() As Boolean Implements IParamTrialBalance.ShowNettTrans
 		Get
-
+			Return mShowNettTrans
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mShowNettTrans = Value
 		End Set
 	End Property
 
 	Public Property ShowDetailed() As Boolean Implements IParamTrialBalance.ShowDetailed
 		Get
-
+			Return mShowDetailed
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mShowDetailed = Value
 		End Set
 	End Property
 
 	Public Property ExpandToAllLevel() As Boolean Implements IParamTrialBalance.ExpandToAllLevel
 		Get
-
+			Return mExpandToAllLevel
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mExpandToAllLevel = Value
 		End Set
 	End Property
 
 	Public Property IsLedgerwise() As Boolean Implements IParamTrialBalance.IsLedgerwise
 		Get
-
+			Return mIsLedgerwise
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mIsLedgerwise = Value
 		End Set
 	End Property
 
 	Public Property IsSilent() As Boolean Implements IParamTrialBalance.IsSilent
 		Get
-
+			Return mIsSilent
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mIsSilent = Value
 		End Set
 	End Property
 
