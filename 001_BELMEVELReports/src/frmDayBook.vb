@@ -65,6 +65,10 @@ Public Class frmDayBook
         grd.Alpha(0, ECOL.VNo) = "Vch No."
         grd.Alpha(0, ECOL.DR_AMOUNT) = "Debit Amount"
         grd.Alpha(0, ECOL.CR_AMOUNT) = "Credit Amount"
+        For Each col As ECOL In New ECOL() {ECOL.ID, ECOL.P1, ECOL.P2, ECOL.P3, ECOL.P4}
+            grd.ColWidth(col) = 0
+        Next
+        grd.ColWidth(ECOL.PARTICULARS) = 200
     End Sub
 
     Private Sub PutColorLine()

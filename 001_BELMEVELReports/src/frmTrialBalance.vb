@@ -45,6 +45,7 @@ Public Class frmTrialBalance
         grd.Alpha(0, ECOL.PARTICULARS) = "Particulars"
         grd.Alpha(0, ECOL.DR_AMOUNT) = "Debit"
         grd.Alpha(0, ECOL.CR_AMOUNT) = "Credit"
+        grd.ColWidth(ECOL.PARTICULARS) = 200
         For i As Integer = 0 To data.Rows.Count - 1
             grd.Alpha(i + 1, ECOL.PARTICULARS) = data.Rows(i).Particulars
             grd.Float(i + 1, ECOL.DR_AMOUNT) = data.Rows(i).Cols(0).ClosingDr
