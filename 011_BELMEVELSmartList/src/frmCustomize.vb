@@ -1,9 +1,9 @@
 Imports DevExpress.XtraReports.UI
 Imports BELMEVEL.Common
 
-Partial Friend Class frmCustomize
+Partial Public Class frmCustomize
     Private IsFirstTimeOpened As Boolean = True
-    Public DisplayOptions As IParamBarCodeLabels
+    Friend DisplayOptions As IParamBarCodeLabels
     ''' <summary>
     ''' When True, closing skips the discard-changes prompt.
     ''' </summary>

@@ -547,6 +547,7 @@ Partial Class MDIMain
         '
         'bbiRestore
         '
+        Me.bbiRestore.Caption = "R&estore Deleted Data"
         Me.bbiRestore.Id = 44
         Me.bbiRestore.Name = "bbiRestore"
         '

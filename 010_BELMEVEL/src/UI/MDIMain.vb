@@ -8,7 +8,6 @@ Imports System.Drawing.Printing
 Imports System.Threading
 Imports BELMEVEL.DataSync
 Imports BELMEVEL.DataSync.Resources
-Imports TPlusPlus = BELMEVEL.Resources.TPlusPlus
 Imports System.Security.Principal
 Imports BELMEVEL.Extension
 Imports System.Net
@@ -804,6 +803,18 @@ eh:
         End Using
     End Sub
     Private Sub bbiPrintLablePrinting_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiPrintLablePrinting.ItemClick
+        Using f As New frmCustomize
+            f.ShowDialog(Me)
+        End Using
+    End Sub
+    ''' <summary>View > Smart Lists, Contacts, Customers and Tools > Restore Deleted Data: 011's windows, as children of the main window.</summary>
+    Private WithEvents bbiSmartList As New DevExpress.XtraBars.BarButtonItem With {.Caption = "&Smart Lists"}
+    Private WithEvents bbiContacts As New DevExpress.XtraBars.BarButtonItem With {.Caption = "C&ontacts"}
+    Private WithEvents bbiCustomers As New DevExpress.XtraBars.BarButtonItem With {.Caption = "C&ustomers"}
+    Private Sub bbiSmartList_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiSmartList.ItemClick, bbiContacts.ItemClick, bbiCustomers.ItemClick, bbiRestore.ItemClick
+        Dim f As Form = If(sender Is bbiSmartList, New frmSmartList(SmartListViews.loadView("Brands")), If(sender Is bbiContacts, New frmContacts, If(sender Is bbiCustomers, CType(New frmCustomersList, Form), New frmRestoreData)))
+        f.MdiParent = Me
+        f.Show()
     End Sub
 
 
@@ -912,9 +923,9 @@ eh:
         bsiFile.LinksPersistInfo.Clear()
         bsiFile.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiNew, False), L(bbiOpen, False), L(bbiClose, False), L(bbiExit, True)})
         bsiView.LinksPersistInfo.Clear()
-        bsiView.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiGettingStarted, False), L(bbiTaskPane, False), L(bbiTaskPaneHelp, False), L(bbiCalculator, True)})
+        bsiView.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiGettingStarted, False), L(bbiTaskPane, False), L(bbiTaskPaneHelp, False), L(bbiCalculator, True), L(bbiSmartList, True), L(bbiContacts, False), L(bbiCustomers, False)})
         bsiTools.LinksPersistInfo.Clear()
-        bsiTools.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiFeatures, False), L(bbiConfigure, False), L(bbiSecurity, False), L(bbiPreferences, False), L(BarButtonItem1, True), L(bsiServer, True), L(bsiLicensing, False), L(bsiDataSync, True)})
+        bsiTools.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiFeatures, False), L(bbiConfigure, False), L(bbiSecurity, False), L(bbiPreferences, False), L(BarButtonItem1, True), L(bsiServer, True), L(bsiLicensing, False), L(bsiDataSync, True), L(bbiRestore, True), L(bbiPrintLablePrinting, False)})
         BarSubItem6.LinksPersistInfo.Clear()
         BarSubItem6.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bsiOpenInMultipleWindows, False), L(BarMdiChildrenListItem1, True)})
         bsiHelp.LinksPersistInfo.Clear()
