@@ -162,4 +162,19 @@ Public Class CompanyScreensTests
             companies.Dispose()
         End Try
     End Sub
+    <Fact>
+    Public Sub ViewSmartListsOpensTheBrandsListOfTheCompanyInTheMainWindow()
+        db.Execute("HomeCo", "INSERT INTO tblBrand (Name) VALUES ('Acme')", "INSERT INTO tblBrand (Name) VALUES ('Zeta')")
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            main.Show()
+            Application.DoEvents()
+            MenuEntry(main, "&View", "&Smart Lists").PerformClick()
+            Dim grd As DevExpress.XtraGrid.GridControl = main.MdiChildren.Single(Function(f) f.GetType().Name = "frmSmartList").Controls.Find("grd", True).OfType(Of DevExpress.XtraGrid.GridControl)().Single()
+            Assert.Equal({"Acme", "Zeta"}, grd.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(CType(r.DataBoundItem, DataRowView)("Name"))).OrderBy(Function(n) n).ToArray())
+        Finally
+            main.Hide()
+            main.Dispose()
+        End Try
+    End Sub
 End Class

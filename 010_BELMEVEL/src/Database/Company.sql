@@ -980,3 +980,24 @@ ALTER TABLE tblCurrency ADD RemoteID nvarchar(50) NULL
 GO
 CREATE TABLE RemoteMasters (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Type nvarchar(50) NULL, Name nvarchar(255) NULL, RemoteID nvarchar(50) NULL, AlterID int NOT NULL DEFAULT 0)
 GO
+
+-- 011 Smart lists: what its queries read. Brands, manufacturers and stock items are views
+-- over the masters' own tables; the rest are tables of their own.
+CREATE VIEW [Brand] AS SELECT CAST(ID AS nvarchar(20)) AS Symbol, Name, CAST(NULL AS nvarchar(50)) AS Entity, CAST(NULL AS nvarchar(50)) AS [Alert], CAST(NULL AS int) AS [User ID], CAST(NULL AS nvarchar(50)) AS Users, CAST(NULL AS nvarchar(50)) AS [Data Entity], ID AS UID, ID AS CUID FROM tblBrand
+GO
+CREATE VIEW [Manufacturer] AS SELECT CAST(ID AS nvarchar(20)) AS Symbol, Name FROM tblManufacturer
+GO
+CREATE VIEW ITEM AS SELECT CAST(ID AS nvarchar(20)) AS Part_No, Name FROM tblStockItem
+GO
+CREATE TABLE [Window Details] ([Window ID] nvarchar(20) NOT NULL PRIMARY KEY, [Show] bit NOT NULL DEFAULT 1)
+GO
+CREATE TABLE TRestoreMaster (WindowID nvarchar(50) NOT NULL PRIMARY KEY, Description nvarchar(255) NULL, Export bit NOT NULL DEFAULT 0)
+GO
+CREATE TABLE TCHBU (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, DepositDate datetime NULL, Amount decimal(18,2) NULL, Export bit NOT NULL DEFAULT 0)
+GO
+CREATE TABLE [Address] (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, City nvarchar(100) NULL)
+GO
+CREATE TABLE Uom_Conversion (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Row int NOT NULL, [Column] int NOT NULL)
+GO
+CREATE PROCEDURE Smart_List_Barcode_GetItems AS SELECT Part_No, Name FROM ITEM
+GO
