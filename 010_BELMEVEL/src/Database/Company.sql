@@ -987,6 +987,8 @@ CREATE VIEW [Brand] AS SELECT CAST(ID AS nvarchar(20)) AS Symbol, Name, CAST(NUL
 GO
 CREATE VIEW [Manufacturer] AS SELECT CAST(ID AS nvarchar(20)) AS Symbol, Name FROM tblManufacturer
 GO
+CREATE VIEW Godown AS SELECT CAST(ID AS nvarchar(20)) AS Symbol, Name, CAST(NULL AS nvarchar(255)) AS [Address Details], CAST(NULL AS nvarchar(50)) AS [State/Province], CAST(NULL AS nvarchar(50)) AS Country, CAST(NULL AS nvarchar(50)) AS Telephone, CAST(NULL AS nvarchar(50)) AS [Fax No], CAST(NULL AS nvarchar(100)) AS [E-mail], CAST(NULL AS nvarchar(50)) AS Entity, CAST(NULL AS nvarchar(50)) AS [Alert], CAST(NULL AS nvarchar(50)) AS [Data Entity], ID AS UID, ID AS CUID, 0 AS Edit_Version, CAST(NULL AS nvarchar(255)) AS UDFField01, CAST(NULL AS nvarchar(255)) AS LayoutForBase FROM tblGodown
+GO
 CREATE VIEW ITEM AS SELECT CAST(ID AS nvarchar(20)) AS Part_No, Name FROM tblStockItem
 GO
 CREATE TABLE [Window Details] ([Window ID] nvarchar(20) NOT NULL PRIMARY KEY, [Show] bit NOT NULL DEFAULT 1)
