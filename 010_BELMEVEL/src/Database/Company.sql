@@ -991,6 +991,10 @@ CREATE VIEW Godown AS SELECT CAST(ID AS nvarchar(20)) AS Symbol, Name, CAST(NULL
 GO
 CREATE VIEW ITEM AS SELECT CAST(ID AS nvarchar(20)) AS Part_No, Name FROM tblStockItem
 GO
+CREATE TABLE Budget_Simple (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Entity nvarchar(50) NULL, Scenario_Name nvarchar(100) NULL, Class nvarchar(50) NULL, [Code] nvarchar(50) NULL, [Description] nvarchar(255) NULL, [Date] datetime NULL, Unit_Code nvarchar(20) NULL, Increment decimal(18,4) NULL, Fixed_Value decimal(18,4) NULL, Daily_Start_Day int NULL, Daily_Number_Ratio decimal(18,4) NULL, Periodic_Number int NULL, Periodic_Ratio decimal(18,4) NULL, Periodic_Period nvarchar(20) NULL, Fiscal_Weights nvarchar(255) NULL, Months_Interval int NULL, Months_Number int NULL, Months_Ratio decimal(18,4) NULL, Months_Start int NULL, Entity_Weightage nvarchar(255) NULL, Voucher_Series_Limits nvarchar(255) NULL, [Alert] nvarchar(50) NULL, [Data Entity] nvarchar(50) NULL, UID int NULL, CUID int NULL)
+GO
+CREATE TABLE Unit_Compound (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Symbol nvarchar(20) NULL, [Unit of Measure] nvarchar(50) NULL, [Base Unit] nvarchar(20) NULL, Conversion decimal(18,4) NULL, [Second Base Unit] nvarchar(20) NULL, [Second Conversion] decimal(18,4) NULL, Entity nvarchar(50) NULL, [Alert] nvarchar(50) NULL, [Data Entity] nvarchar(50) NULL, [Date] datetime NULL, UID int NULL, CUID int NULL, Edit_Version int NULL)
+GO
 CREATE TABLE [Window Details] ([Window ID] nvarchar(20) NOT NULL PRIMARY KEY, [Show] bit NOT NULL DEFAULT 1)
 GO
 CREATE TABLE TRestoreMaster (WindowID nvarchar(50) NOT NULL PRIMARY KEY, Description nvarchar(255) NULL, Export bit NOT NULL DEFAULT 0)
