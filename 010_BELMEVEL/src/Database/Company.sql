@@ -985,3 +985,30 @@ GO
 -- DatabaseLayer.DBLedger.GetRate, FactoryDepreciation).
 ALTER TABLE LEDGER ADD DepreciationRate decimal(18,4) NULL
 GO
+
+-- 011 Smart lists: what its queries read. Brands, manufacturers and stock items are views
+-- over the masters' own tables; the rest are tables of their own.
+CREATE VIEW [Brand] AS SELECT CAST(ID AS nvarchar(20)) AS Symbol, Name, CAST(NULL AS nvarchar(50)) AS Entity, CAST(NULL AS nvarchar(50)) AS [Alert], CAST(NULL AS int) AS [User ID], CAST(NULL AS nvarchar(50)) AS Users, CAST(NULL AS nvarchar(50)) AS [Data Entity], ID AS UID, ID AS CUID FROM tblBrand
+GO
+CREATE VIEW [Manufacturer] AS SELECT CAST(ID AS nvarchar(20)) AS Symbol, Name FROM tblManufacturer
+GO
+CREATE VIEW Godown AS SELECT CAST(ID AS nvarchar(20)) AS Symbol, Name, CAST(NULL AS nvarchar(255)) AS [Address Details], CAST(NULL AS nvarchar(50)) AS [State/Province], CAST(NULL AS nvarchar(50)) AS Country, CAST(NULL AS nvarchar(50)) AS Telephone, CAST(NULL AS nvarchar(50)) AS [Fax No], CAST(NULL AS nvarchar(100)) AS [E-mail], CAST(NULL AS nvarchar(50)) AS Entity, CAST(NULL AS nvarchar(50)) AS [Alert], CAST(NULL AS nvarchar(50)) AS [Data Entity], ID AS UID, ID AS CUID, 0 AS Edit_Version, CAST(NULL AS nvarchar(255)) AS UDFField01, CAST(NULL AS nvarchar(255)) AS LayoutForBase FROM tblGodown
+GO
+CREATE VIEW ITEM AS SELECT CAST(ID AS nvarchar(20)) AS Part_No, Name FROM tblStockItem
+GO
+CREATE TABLE Budget_Simple (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Entity nvarchar(50) NULL, Scenario_Name nvarchar(100) NULL, Class nvarchar(50) NULL, [Code] nvarchar(50) NULL, [Description] nvarchar(255) NULL, [Date] datetime NULL, Unit_Code nvarchar(20) NULL, Increment decimal(18,4) NULL, Fixed_Value decimal(18,4) NULL, Daily_Start_Day int NULL, Daily_Number_Ratio decimal(18,4) NULL, Periodic_Number int NULL, Periodic_Ratio decimal(18,4) NULL, Periodic_Period nvarchar(20) NULL, Fiscal_Weights nvarchar(255) NULL, Months_Interval int NULL, Months_Number int NULL, Months_Ratio decimal(18,4) NULL, Months_Start int NULL, Entity_Weightage nvarchar(255) NULL, Voucher_Series_Limits nvarchar(255) NULL, [Alert] nvarchar(50) NULL, [Data Entity] nvarchar(50) NULL, UID int NULL, CUID int NULL)
+GO
+CREATE TABLE Unit_Compound (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Symbol nvarchar(20) NULL, [Unit of Measure] nvarchar(50) NULL, [Base Unit] nvarchar(20) NULL, Conversion decimal(18,4) NULL, [Second Base Unit] nvarchar(20) NULL, [Second Conversion] decimal(18,4) NULL, Entity nvarchar(50) NULL, [Alert] nvarchar(50) NULL, [Data Entity] nvarchar(50) NULL, [Date] datetime NULL, UID int NULL, CUID int NULL, Edit_Version int NULL)
+GO
+CREATE TABLE [Window Details] ([Window ID] nvarchar(20) NOT NULL PRIMARY KEY, [Show] bit NOT NULL DEFAULT 1)
+GO
+CREATE TABLE TRestoreMaster (WindowID nvarchar(50) NOT NULL PRIMARY KEY, Description nvarchar(255) NULL, Export bit NOT NULL DEFAULT 0)
+GO
+CREATE TABLE TCHBU (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, DepositDate datetime NULL, Amount decimal(18,2) NULL, Export bit NOT NULL DEFAULT 0)
+GO
+CREATE TABLE [Address] (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, City nvarchar(100) NULL)
+GO
+CREATE TABLE Uom_Conversion (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Row int NOT NULL, [Column] int NOT NULL)
+GO
+CREATE PROCEDURE Smart_List_Barcode_GetItems AS SELECT Part_No, Name FROM ITEM
+GO
