@@ -985,3 +985,12 @@ GO
 -- DatabaseLayer.DBLedger.GetRate, FactoryDepreciation).
 ALTER TABLE LEDGER ADD DepreciationRate decimal(18,4) NULL
 GO
+
+-- Payroll (003): designations of the designation master (Designation), and the holiday calendar's
+-- holidays (HolidayMaster) with their dates (HolidayDetl).
+CREATE TABLE Designation (DesignationID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Designation nvarchar(100) NULL)
+GO
+CREATE TABLE HolidayMaster (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Description nvarchar(255) NULL, IsPaidHoliday bit NOT NULL DEFAULT 0, TotalDays int NOT NULL DEFAULT 1, ModifiedDate datetime NULL)
+GO
+CREATE TABLE HolidayDetl (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, HolidayMasterID int NULL, HolidayDate datetime NULL, ISCompanyHoliday int NOT NULL DEFAULT 0)
+GO
