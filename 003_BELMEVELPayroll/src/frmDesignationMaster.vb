@@ -1,4 +1,4 @@
-Imports System.ComponentModel
+﻿Imports System.ComponentModel
 Imports BELMEVEL
 ''' <summary>
 ''' Designation master screen. Every action works on desg, the object created by EmptyFill or loaded
@@ -199,7 +199,9 @@ Friend Class frmDesignationMaster
     Private Sub frmDesignationMaster_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.TvwMain = New Landevel.UI.XpTreeView(Me.PnlMainTwo)
         Call FillCombo()
+        Me.TvwMain.Nodes.Add(CStr(TPId.IDnone), "Designations").Tag = TPId.IDGroup
         Me.TvwMain.SelectedNode = Me.TvwMain.Nodes(0)
+        Me.CreateNew()
     End Sub
 
     ''' <summary>
