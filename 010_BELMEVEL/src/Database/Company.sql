@@ -994,3 +994,6 @@ CREATE TABLE HolidayMaster (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Descripti
 GO
 CREATE TABLE HolidayDetl (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, HolidayMasterID int NULL, HolidayDate datetime NULL, ISCompanyHoliday int NOT NULL DEFAULT 0)
 GO
+-- The payroll gallery's entries (003 frmPayrollGalleryNew reads them: menu ID, caption, feature, event, parent menu).
+CREATE TABLE tblRightsMenus (fldID nvarchar(100) NOT NULL PRIMARY KEY, fldText nvarchar(255) NULL, fldFeature nvarchar(100) NULL, fldEvent nvarchar(255) NULL, fldParentMenu nvarchar(100) NULL)
+GO

@@ -77,6 +77,7 @@ Partial Class MDIMain
         Me.bbiShowHideToolbar = New DevExpress.XtraBars.BarButtonItem
         Me.bbiNew = New DevExpress.XtraBars.BarButtonItem
         Me.bbiCalculator = New DevExpress.XtraBars.BarButtonItem
+        Me.bbiPayroll = New DevExpress.XtraBars.BarButtonItem
         Me.BarMdiChildrenListItem1 = New DevExpress.XtraBars.BarMdiChildrenListItem
         Me.bbiHelpContents = New DevExpress.XtraBars.BarButtonItem
         Me.BarButtonItem5 = New DevExpress.XtraBars.BarButtonItem
@@ -336,7 +337,7 @@ Partial Class MDIMain
         Me.BarManager1.DockControls.Add(Me.barDockControlLeft)
         Me.BarManager1.DockControls.Add(Me.barDockControlRight)
         Me.BarManager1.Form = Me
-        Me.BarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.bbiExit, Me.BarSubItem2, Me.bsiView, Me.BarSubItem4, Me.bsiTools, Me.BarSubItem6, Me.bsiHelp, Me.bbiShowHideToolbar, Me.bbiNew, Me.bbiCalculator, Me.BarMdiChildrenListItem1, Me.bbiHelpContents, Me.BarButtonItem5, Me.bbiContactUs, Me.bbiCheckForUpdates, Me.bbiDetectAndRepair, Me.bbiAbout, Me.bbiOpen, Me.bbiClose, Me.bbiRestore, Me.BarButtonItem14, Me.BarButtonItem15, Me.BarButtonItem16, Me.BarButtonItem17, Me.BarButtonItem18, Me.BarButtonItem19, Me.bsiFile, Me.bbiGettingStarted, Me.bbiTaskPane, Me.bbiTaskPaneHelp, Me.bbiSearch, Me.bbiFeatures, Me.bbiConfigure, Me.bbiPreferences, Me.bbiSecurity, Me.bbiMyTplusplus, Me.BarEditItem2, Me.bbiCompactRepair, Me.bsiDataSync, Me.bbiServerMode, Me.bbiClientMode, Me.bsiLicensing, Me.bbiChangeRegistration, Me.bbiActivate, Me.bbiLicenseBackup, Me.bbiLicenseRestore, Me.bbiModifyCompanyKey, Me.bsiServer, Me.bbiCompanySettings, Me.bbiClientSettings, Me.BarButtonItem1, Me.bbiRepairActiveCompany, Me.bbiModuleRegistration, Me.bbiMachineKey, Me.bbiEmailLogFile, Me.bbiOfflineSync, Me.bbiPrintLablePrinting, Me.bsiOpenInMultipleWindows, Me.bciMaster, Me.bciTransactions, Me.BarButtonItem2, Me.BarButtonItem3, Me.bciReports})
+        Me.BarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.bbiExit, Me.BarSubItem2, Me.bsiView, Me.BarSubItem4, Me.bsiTools, Me.BarSubItem6, Me.bsiHelp, Me.bbiShowHideToolbar, Me.bbiNew, Me.bbiCalculator, Me.BarMdiChildrenListItem1, Me.bbiHelpContents, Me.BarButtonItem5, Me.bbiContactUs, Me.bbiCheckForUpdates, Me.bbiDetectAndRepair, Me.bbiAbout, Me.bbiOpen, Me.bbiClose, Me.bbiRestore, Me.BarButtonItem14, Me.BarButtonItem15, Me.BarButtonItem16, Me.BarButtonItem17, Me.BarButtonItem18, Me.BarButtonItem19, Me.bsiFile, Me.bbiGettingStarted, Me.bbiTaskPane, Me.bbiTaskPaneHelp, Me.bbiSearch, Me.bbiFeatures, Me.bbiConfigure, Me.bbiPreferences, Me.bbiSecurity, Me.bbiMyTplusplus, Me.BarEditItem2, Me.bbiCompactRepair, Me.bsiDataSync, Me.bbiServerMode, Me.bbiClientMode, Me.bsiLicensing, Me.bbiChangeRegistration, Me.bbiActivate, Me.bbiLicenseBackup, Me.bbiLicenseRestore, Me.bbiModifyCompanyKey, Me.bsiServer, Me.bbiCompanySettings, Me.bbiClientSettings, Me.BarButtonItem1, Me.bbiRepairActiveCompany, Me.bbiModuleRegistration, Me.bbiMachineKey, Me.bbiEmailLogFile, Me.bbiOfflineSync, Me.bbiPrintLablePrinting, Me.bsiOpenInMultipleWindows, Me.bciMaster, Me.bciTransactions, Me.BarButtonItem2, Me.BarButtonItem3, Me.bciReports, Me.bbiPayroll})
         Me.BarManager1.MainMenu = Me.Bar2
         Me.BarManager1.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemComboBox1, Me.RepositoryItemTextEdit1, Me.RepositoryItemHyperLinkEdit1})
         '
@@ -450,7 +451,7 @@ Partial Class MDIMain
         '
         Me.bsiTools.Caption = "&Tools"
         Me.bsiTools.Id = 8
-        Me.bsiTools.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.bsiDataSync, True)})
+        Me.bsiTools.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.bsiDataSync, True), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiPayroll, True)})
         Me.bsiTools.Name = "bsiTools"
         '
         'bsiDataSync
@@ -731,6 +732,12 @@ Partial Class MDIMain
         Me.bbiClientSettings.Id = 85
         Me.bbiClientSettings.Name = "bbiClientSettings"
         '
+        'bbiPayroll
+        '
+        Me.bbiPayroll.Caption = "&Payroll"
+        Me.bbiPayroll.Id = 105
+        Me.bbiPayroll.Name = "bbiPayroll"
+        '
         'BarButtonItem1
         '
         Me.BarButtonItem1.Caption = "Plug-ins"
@@ -854,6 +861,7 @@ Partial Class MDIMain
     Friend WithEvents bbiShowHideToolbar As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents bbiNew As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents bbiCalculator As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiPayroll As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarMdiChildrenListItem1 As DevExpress.XtraBars.BarMdiChildrenListItem
     Friend WithEvents bbiHelpContents As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarButtonItem5 As DevExpress.XtraBars.BarButtonItem

@@ -541,6 +541,12 @@ Partial Public Class MDIMain
     End Sub
 
 
+    ''' <summary>Tools > Payroll opens the payroll gallery (003) in the main window.</summary>
+    Private Sub bbiPayroll_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiPayroll.ItemClick
+        Dim gallery As New BELMEVEL.Payroll.frmPayrollGalleryNew(Me)
+        gallery.Show()
+    End Sub
+
     Private Sub mnuCalculator_Click(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiCalculator.ItemClick
         Call ShowCalculator(sender, e)
     End Sub
