@@ -451,7 +451,7 @@ Partial Class MDIMain
         '
         Me.bsiTools.Caption = "&Tools"
         Me.bsiTools.Id = 8
-        Me.bsiTools.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.bsiDataSync, True), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiPayroll, True)})
+        Me.bsiTools.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.bsiDataSync, True)})
         Me.bsiTools.Name = "bsiTools"
         '
         'bsiDataSync
