@@ -17,7 +17,7 @@ Public Class frmHolidayCalender
     Private fAllHolidays As DevExpress.XtraScheduler.Native.HolidayBaseCollection
     Dim h As ICompanyHoliday                    'object of business layer
     Dim v As ICompanyHolidayView                'object of business View
-    Private StartDate As DateTime
+    Private StartDate As DateTime = Today
     Private Sub frmWeeklyHoliday_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call frmSetup(Me)
         sControl.Views.DayView.ShowAllDayArea = True
