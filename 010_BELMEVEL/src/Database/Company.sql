@@ -1012,3 +1012,15 @@ CREATE TABLE Uom_Conversion (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Row int 
 GO
 CREATE PROCEDURE Smart_List_Barcode_GetItems AS SELECT Part_No, Name FROM ITEM
 GO
+
+-- Payroll (003): designations of the designation master (Designation), and the holiday calendar's
+-- holidays (HolidayMaster) with their dates (HolidayDetl).
+CREATE TABLE Designation (DesignationID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Designation nvarchar(100) NULL)
+GO
+CREATE TABLE HolidayMaster (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Description nvarchar(255) NULL, IsPaidHoliday bit NOT NULL DEFAULT 0, TotalDays int NOT NULL DEFAULT 1, ModifiedDate datetime NULL)
+GO
+CREATE TABLE HolidayDetl (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, HolidayMasterID int NULL, HolidayDate datetime NULL, ISCompanyHoliday int NOT NULL DEFAULT 0)
+GO
+-- The payroll gallery's entries (003 frmPayrollGalleryNew reads them: menu ID, caption, feature, event, parent menu).
+CREATE TABLE tblRightsMenus (fldID nvarchar(100) NOT NULL PRIMARY KEY, fldText nvarchar(255) NULL, fldFeature nvarchar(100) NULL, fldEvent nvarchar(255) NULL, fldParentMenu nvarchar(100) NULL)
+GO
