@@ -463,9 +463,39 @@ Public Class MasterBaseNew
     Private Sub MasterBaseNew_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
 
     End Sub
-    Private Sub MasterBase_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MasterBase_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        For Each c As Control In Controls.Cast(Of Control)().Where(Function(k) k.Dock = DockStyle.None).ToList()
+            pnlOuterSub.Controls.Add(c)
+        Next
+        pnlOuterSub.BringToFront()
+        PerformLayout()
+        LayOutUnplaced(pnlOuterSub, If(Parent Is Nothing, Me, Parent).ClientSize.Width - ClientSize.Width + pnlOuterSub.ClientSize.Width)
+    End Sub
 
-
+    ''' <summary>
+    ''' Lays out, within width, the children of parent and of its panels that were never placed (all at
+    ''' one location, none docked) in designer order: a label starts a row and its editors follow it;
+    ''' a panel is sized to its content (an empty one to nothing, behind the rest) and scrolls where it overflows.
+    ''' </summary>
+    Private Shared Sub LayOutUnplaced(ByVal parent As Control, ByVal width As Integer)
+        Dim kids As List(Of Control) = parent.Controls.Cast(Of Control)().Where(Function(c) c.Dock = DockStyle.None).ToList()
+        For Each c As Control In kids
+            If TypeOf c Is Panel OrElse TypeOf c Is GroupBox OrElse TypeOf c Is UserControl Then LayOutUnplaced(c, width - 8)
+        Next
+        If kids.Count = 0 OrElse kids.Exists(Function(c) c.Location <> kids(0).Location) OrElse TypeOf parent Is FlowLayoutPanel OrElse TypeOf parent Is TableLayoutPanel Then Return
+        Const pad As Integer = 4
+        Dim x As Integer = pad, y As Integer = pad, rowHeight As Integer = 0
+        For Each c As Control In kids
+            If TypeOf c Is Panel AndAlso c.Controls.Count = 0 Then c.Size = Size.Empty : c.SendToBack() : Continue For
+            If TypeOf c Is Label Then c.AutoSize = True
+            If TypeOf c Is FlowLayoutPanel OrElse TypeOf c Is TableLayoutPanel Then c.Size = c.GetPreferredSize(New Size(width, 0))
+            If x > pad AndAlso (TypeOf c Is Label OrElse x + c.Width > width) Then x = pad : y += rowHeight + pad : rowHeight = 0
+            c.Location = New Point(x, y)
+            x = If(TypeOf c Is Label, Math.Max(c.Right, 150), c.Right) + pad
+            rowHeight = Math.Max(rowHeight, c.Height)
+        Next
+        If parent.Dock = DockStyle.None Then parent.AutoSize = True
+        If TypeOf parent Is ScrollableControl Then DirectCast(parent, ScrollableControl).AutoScroll = True
     End Sub
 
     ''' <summary>

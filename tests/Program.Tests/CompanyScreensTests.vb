@@ -142,7 +142,7 @@ Public Class CompanyScreensTests
         End Try
     End Sub
     <Fact>
-    Public Sub AltMOpensTheMastersGalleryWhoseLedgerEntryOpensTheLedgerScreenInTheMainWindow()
+    Public Sub AltMOpensTheMastersGalleryWhoseLedgerEntryOpensTheLedgerScreenInTheMainWindowWithItsFieldsLaidOut()
         Dim companies As New BELMEVEL.CompanyCollection
         companies.OpenCompany("HomeCo", True)
         Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
@@ -154,7 +154,8 @@ Public Class CompanyScreensTests
             Dim list As ListView = main.MdiChildren.OfType(Of MasterForm)().Single().Controls.OfType(Of ListView)().Single()
             list.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "Accounts: Ledger").Selected = True
             GetType(ListView).GetMethod("OnItemActivate", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(list, New Object() {EventArgs.Empty})
-            Assert.Single(main.MdiChildren, Function(f) f.GetType().Name = "frmTestLedger")
+            Dim ledger As Form = Assert.Single(main.MdiChildren, Function(f) f.GetType().Name = "frmTestLedger")
+            Assert.NotEqual(CType(Field(ledger, "Panel4"), Control).Location, CType(Field(ledger, "rdoType"), Control).Location)
         Finally
             main.Hide()
             main.Dispose()
