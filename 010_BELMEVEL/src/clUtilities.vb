@@ -220,6 +220,9 @@ Friend Class WindowFactory
     ''' variables if the updated values are needed afterwards.
     ''' </summary>
     Friend Shared Sub LoadVoucherEntry(ByRef VoucherTypeName As String, ByRef VoucherTypeAbbr As String, ByRef VoucherTypeID As Integer, ByRef IsInvoice As Boolean, ByRef SortPosition As Integer, ByVal IsAccountingMode As Boolean, Optional ByVal useManufacturingExcise As Boolean = False, Optional ByVal userAbbr As [String] = "")
+        Dim frm As New BELMEVEL.Transaction.frmVoucher(VoucherTypeID, False) With {.Text = VoucherTypeName}
+        frm.MdiParent = UI.MDIMain.DefInstance
+        frm.Show()
     End Sub
 
     Friend Shared Sub SetAppNormalAppShutDown()

@@ -226,6 +226,7 @@ Public Class frmVoucher
     End Sub
 
     Public Sub New(ByVal iVoucherTypeID As Integer, ByVal bDummyAddMode As Boolean)
+        MyBase.New(iVoucherTypeID)
     End Sub
 
     ''' <summary>

@@ -580,6 +580,8 @@ CREATE TABLE CostCategory (CostCategoryID int IDENTITY(1,1) NOT NULL PRIMARY KEY
 GO
 CREATE TABLE VoucherType (VoucherType_Id int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL)
 GO
+INSERT INTO VoucherType (Name) VALUES ('Payment'), ('Receipt'), ('Contra'), ('Journal'), ('Sales'), ('Purchase'), ('Credit Note'), ('Debit Note'), ('Memo')
+GO
 CREATE TABLE salespe (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, salesperson_name nvarchar(255) NULL)
 GO
 

@@ -8,7 +8,6 @@ Imports System.Drawing.Printing
 Imports System.Threading
 Imports BELMEVEL.DataSync
 Imports BELMEVEL.DataSync.Resources
-Imports TPlusPlus = BELMEVEL.Resources.TPlusPlus
 Imports System.Security.Principal
 Imports BELMEVEL.Extension
 Imports System.Net

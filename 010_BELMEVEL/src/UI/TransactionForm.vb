@@ -11,8 +11,23 @@ Namespace UI
         ''' <summary>Open each screen in its own window instead of reusing this one.</summary>
         Public ShowMultipleWindow As Boolean
 
+        Private WithEvents lvVouchers As New ListView With {.Dock = DockStyle.Fill, .View = View.List, .MultiSelect = False}
+
+        ''' <summary>Lists the company's voucher types (VoucherType rows).</summary>
         Public Sub New()
             Text = "Transactions"
+            Controls.Add(lvVouchers)
+            For Each row As DataRow In New DBHelper().GetDataTable("VoucherType").Rows
+                lvVouchers.Items.Add(New ListViewItem(CStr(row("Name"))) With {.Tag = row("VoucherType_Id")})
+            Next
+        End Sub
+
+        ''' <summary>Opens the chosen voucher type's entry screen (double click or Enter).</summary>
+        Private Sub lvVouchers_ItemActivate(ByVal sender As Object, ByVal e As EventArgs) Handles lvVouchers.ItemActivate
+            If lvVouchers.SelectedItems.Count = 0 Then Exit Sub
+            With lvVouchers.SelectedItems(0)
+                WindowFactory.LoadVoucherEntry(.Text, "", CInt(.Tag), False, .Index, True)
+            End With
         End Sub
 
         Public Shared Property DefInstance() As TransactionForm
