@@ -18,7 +18,7 @@ Public Class VoucherTests
             Dim list As ListView = main.MdiChildren.OfType(Of TransactionForm)().Single().Controls.OfType(Of ListView)().Single()
             list.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "Payment").Selected = True
             GetType(ListView).GetMethod("OnItemActivate", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(list, New Object() {EventArgs.Empty})
-            Assert.Equal("Payment", main.MdiChildren.Single(Function(f) f.GetType().Name = "frmVoucher").Text)
+            Assert.Equal("Payment", main.MdiChildren.Single(Function(f) f.GetType().Name = "frmVoucher" AndAlso f.Visible).Text)
         Finally
             main.Hide()
             main.Dispose()
