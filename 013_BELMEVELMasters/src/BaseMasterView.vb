@@ -35,7 +35,7 @@ Public MustInherit Class BaseMasterView
     End Sub
 
     Public Overloads Overrides Function Contains(ByVal id As Object) As Boolean
-
+        Return MyBase.Contains(id)
     End Function
 
 
@@ -43,23 +43,23 @@ Public MustInherit Class BaseMasterView
 
     Public Overrides ReadOnly Property Count() As Integer
         Get
-
+            Return MyBase.Count
         End Get
     End Property
 
 
     Protected Friend Overrides Property DataTable() As DataTable
         Get
-
+            Return MyBase.DataTable
         End Get
         Set(ByVal value As DataTable)
-
+            MyBase.DataTable = value
         End Set
     End Property
 
     Public Overrides ReadOnly Property DataView() As DataView
         Get
-
+            Return MyBase.DataView
         End Get
     End Property
 
@@ -100,6 +100,7 @@ Public MustInherit Class BaseMasterView
     ''' IBaseView.GetByPrimaryKey directly.
     ''' </summary>
     Public Overrides Function GetByPrimaryKey(ByVal primaryKey As Integer) As IBaseEntity Implements IBaseView.GetByPrimaryKey
+        Return BaseGetByPrimaryKey(primaryKey)
     End Function
 
     Public Function GetByDataRow(ByVal dr As DataRow) As IBaseEntity Implements IBaseMasterView.GetByDataRow

@@ -973,8 +973,9 @@ Partial Public Class Ledger
     End Sub
     Public Overrides Sub Save()
         Try
-
+            m_view.UpdateBaseView(Me)
         Catch ex As Exception
+            Throw
         End Try
 
     End Sub
@@ -985,8 +986,9 @@ Partial Public Class Ledger
 
     Public Overrides Sub Delete()
         Try
-
+            ExecuteIDCommand(CommandOperation.DeleteByKey)
         Catch ex As Exception
+            Throw
         End Try
 
     End Sub

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The Ledger records (Ledger table, key LedgerID); hands out new Ledger entities.
+''' The Ledger records (Ledger table, key ID); hands out new Ledger entities.
 ''' </summary>
 <Serializable()> _
 Public Class LedgerView
@@ -7,15 +7,15 @@ Public Class LedgerView
     Implements ILedgerView
 
     Public Sub New(ByVal bLoadAllData As Boolean)
-        MyBase.New("Ledger", "LedgerID", bLoadAllData)
+        MyBase.New("Ledger", "ID", bLoadAllData)
     End Sub
 
     Public Sub New()
-        MyBase.New("Ledger", "LedgerID")
+        MyBase.New("Ledger", "ID")
     End Sub
 
     Public Sub New(ByVal sFilter As String)
-        MyBase.New("Ledger", "LedgerID", sFilter)
+        MyBase.New("Ledger", "ID", sFilter)
     End Sub
 
     ''' <summary>The ledger with that id; Nothing when there is none.</summary>

@@ -1,10 +1,10 @@
 Partial Public Class frmTestLedger
     ''' <summary>
     ''' The ledger screen's working state that the old framework kept in RDo: the ledger being
-    ''' edited, the master ID it was opened with, and whether balances are maintained.
+    ''' edited (a blank one until the first is made), the master ID it was opened with, and whether balances are maintained.
     ''' </summary>
     Private NotInheritable Class RDo
-        Public Shared Ledger As ILedger
+        Public Shared Ledger As ILedger = New LedgerView().CreateLedger()
         Public Shared MasterID As String
         Public Shared MaintainBalances As Boolean
 

@@ -243,7 +243,7 @@ Partial Public Class frmTestLedger
 
         ' The new template gets a fresh Guid as its key and ID 0. gId at the end reads that ID
         ' back through RDo.Ledger.
-        ledger = ledger.CreateNewTemplate(Nothing)
+        ledger = New LedgerView().CreateLedger()
 
         'key var
         ledger.Guid = System.Guid.NewGuid().ToString
@@ -342,6 +342,7 @@ Partial Public Class frmTestLedger
 
         DeleteTemporaryAddress()
         TransactionBase.DeleteAllFromItemsWhoseAliasIsTheseIDs(mID, eFeatures.efLedger)
+        RDo.Ledger.Delete()
 
 
         ' The tab is closed only when this form is both the active sheet and visible. Both names
@@ -819,8 +820,10 @@ Partial Public Class frmTestLedger
                 Return False
             End If
         End If
-
-
+        ledger.Name = txtName.Text
+        ledger.Save()
+        LastSavedRecordID = ledger.ID
+        Return True
     End Function
 
 

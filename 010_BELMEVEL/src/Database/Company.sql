@@ -985,3 +985,19 @@ GO
 -- DatabaseLayer.DBLedger.GetRate, FactoryDepreciation).
 ALTER TABLE LEDGER ADD DepreciationRate decimal(18,4) NULL
 GO
+
+-- The ledger's own columns (013 Ledger, frmTestLedger: the ledger rows the screen saves).
+ALTER TABLE LEDGER ADD BankDetailsID int NULL
+GO
+ALTER TABLE LEDGER ADD GroupsID int NULL
+GO
+ALTER TABLE LEDGER ADD InterestDetailsRangeID int NULL
+GO
+ALTER TABLE LEDGER ADD LastModifiedBy nvarchar(255) NULL
+GO
+ALTER TABLE LEDGER ADD ExCiseDetailsID int NULL
+GO
+ALTER TABLE LEDGER ADD GroupNo int NULL
+GO
+ALTER TABLE LEDGER ADD GUID nvarchar(50) NULL
+GO
