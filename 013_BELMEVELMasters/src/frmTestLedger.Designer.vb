@@ -563,6 +563,8 @@ Partial Class frmTestLedger
         '
         'Frame_CalcMethod
         '
+        Me.Frame_CalcMethod.Controls.Add(Me.cmbCalcMethod)
+        Me.Frame_CalcMethod.Controls.Add(Me.lblCalcMethod)
         resources.ApplyResources(Me.Frame_CalcMethod, "Frame_CalcMethod")
         Me.Frame_CalcMethod.Name = "Frame_CalcMethod"
         '
@@ -650,6 +652,7 @@ Partial Class frmTestLedger
         'Panel5
         '
         resources.ApplyResources(Me.Panel5, "Panel5")
+        Me.Panel5.Controls.Add(Me.txtName)
         Me.Panel5.Controls.Add(Me.lblName)
         Me.Panel5.Name = "Panel5"
         '
@@ -846,6 +849,7 @@ Partial Class frmTestLedger
         Me.pnlBody.Controls.Add(Me.Label6)
         Me.pnlBody.Controls.Add(Me.pnlVAT)
         Me.pnlBody.Controls.Add(Me.pnlTypeOfDutyTax)
+        Me.pnlBody.Controls.Add(Me.Frame_CalcMethod)
         Me.pnlBody.Controls.Add(Me.pnlDefaultVatTaxClass)
         Me.pnlBody.Controls.Add(Me.pnlTCS)
         Me.pnlBody.Controls.Add(Me.pnlChequePrinting)

@@ -81,8 +81,8 @@ Partial Public Class frmTestLedger
     Private mDataTables As New LedgerTables
 
     ''' <summary>
-    ''' The lookup tables of the screen's lists: the interest calculation methods (Name, ID) and
-    ''' the closing balances.
+    ''' The lookup tables of the screen's lists: the interest calculation methods (Name, ID: the
+    ''' interest styles) and the closing balances.
     ''' </summary>
     Private NotInheritable Class LedgerTables
         Public ReadOnly CalculationMethodDataTable As New DataTable
@@ -91,6 +91,9 @@ Partial Public Class frmTestLedger
         Public Sub New()
             CalculationMethodDataTable.Columns.Add("Name", GetType(String))
             CalculationMethodDataTable.Columns.Add("ID", GetType(Integer))
+            For Each style As eStyle In [Enum].GetValues(GetType(eStyle))
+                CalculationMethodDataTable.Rows.Add(style.ToString(), CInt(style))
+            Next
         End Sub
     End Class
 
@@ -414,6 +417,7 @@ Partial Public Class frmTestLedger
         AttachFormEvents = False
 
         FillServiceTaxCombo()
+        cboTypeOfDutyTax.DataSource = [Enum].GetValues(GetType(eTypeOfDutyTax))
 
         ''reintroducing old style 
         initializationTable = New DBMisc().GetDataTableSQL("SELECT ID, Name FROM Ledger")
