@@ -93,7 +93,7 @@ Public MustInherit Class BaseEntity : Implements IComparable, IBaseEntity, INoti
     ''' column or the value is NULL.
     ''' </summary>
     Protected Friend Function GetColumnValue(ByVal column As String, Optional ByVal defaultValue As Object = Nothing) As Object
-        If m_row Is Nothing OrElse column Is Nothing OrElse m_row.RowState = DataRowState.Deleted Then Return defaultValue
+        If m_row Is Nothing OrElse column Is Nothing OrElse m_row.RowState = DataRowState.Deleted OrElse Not m_row.HasVersion(DataRowVersion.Default) Then Return defaultValue
         If Not m_row.Table.Columns.Contains(column) Then Return defaultValue
         Dim value As Object = m_row(column)
         If IsDBNull(value) Then Return defaultValue

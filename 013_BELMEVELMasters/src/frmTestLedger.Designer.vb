@@ -846,6 +846,7 @@ Partial Class frmTestLedger
         '
         'pnlBody
         '
+        Me.pnlBody.Controls.Add(Me.Frame_OpBalance)
         Me.pnlBody.Controls.Add(Me.Label6)
         Me.pnlBody.Controls.Add(Me.pnlVAT)
         Me.pnlBody.Controls.Add(Me.pnlTypeOfDutyTax)

@@ -501,6 +501,8 @@ Partial Public Class frmTestLedger
             temprow.Item("ParentID") = .ParentID
             temprow.Item("ExciseDetailsID") = .ExCiseDetailsID
             temprow.Item("Alias") = .Alias
+            temprow.Item("Opening Balance") = .OpBalance
+            temprow.Item("Dr/Cr") = 0
         End With
         mLedgerDataTable.Rows.Add(temprow)
     End Sub

@@ -13,10 +13,11 @@ namespace SqlServer
     {
         static readonly CultureInfo Inv = CultureInfo.InvariantCulture;
 
-        public static long Write(TdsWriter w, SqliteDataReader r, bool inProc, bool nocount, Func<string, string, string, string> declaredType, string[] hints)
+        public static long Write(TdsWriter w, SqliteDataReader r, bool inProc, bool nocount, Func<string, string, string, string> declaredType, string[] hints, bool browse = false)
         {
             int n = r.FieldCount;
             var decl = new string[n]; var cols = new Column[n]; var full = new string[n];
+            var baseTable = new string[n]; var baseColumn = new string[n]; var key = new bool[n];
             System.Data.DataTable schema = null;
             try { schema = r.GetSchemaTable(); } catch (Exception) { }
             for (int i = 0; i < n; i++)
@@ -42,6 +43,7 @@ namespace SqlServer
                         if (!string.IsNullOrEmpty(full[i])) decl[i] = full[i].Split('(')[0].Trim();
                         cols[i].Identity = info["IsAutoIncrement"] is bool && (bool)info["IsAutoIncrement"];
                         cols[i].NotNull = info["AllowDBNull"] is bool && !(bool)info["AllowDBNull"];
+                        baseTable[i] = table; baseColumn[i] = column; key[i] = info["IsKey"] is bool && (bool)info["IsKey"];
                     }
                 }
             }
@@ -82,6 +84,7 @@ namespace SqlServer
                 }
             }
             w.ColMetadata(cols);
+            if (browse && n > 0 && baseTable.All(x => x != null)) w.BrowseInfo(cols, baseTable, baseColumn, key);
             foreach (var row in rows) w.Row(cols, row);
             w.Done(inProc ? 0xFF : 0xFD, TdsWriter.DoneMore | (nocount ? 0 : TdsWriter.DoneCount), 0xC1, rows.Count);
             return rows.Count;

@@ -3,6 +3,7 @@
 using System;
 using System.Collections.Generic;
 using System.IO;
+using System.Linq;
 using System.Text;
 
 namespace SqlServer
@@ -82,6 +83,24 @@ namespace SqlServer
                 TypeInfo(c);
                 BVarChar(c.Name);
             }
+        }
+
+        // Browse-mode tokens after COLMETADATA: TABNAME (the base tables, one part each) and COLINFO
+        // (each column's table, key flag and base column name when it differs).
+        public void BrowseInfo(IList<Column> cols, string[] tables, string[] columns, bool[] key)
+        {
+            var names = tables.Distinct(StringComparer.OrdinalIgnoreCase).ToList();
+            Sized(0xA4, t => { foreach (var name in names) { t.Byte(1); t.USVarChar(name); } });
+            Sized(0xA5, t =>
+            {
+                for (int i = 0; i < cols.Count; i++)
+                {
+                    bool different = !string.Equals(cols[i].Name, columns[i], StringComparison.Ordinal);
+                    t.Byte(i + 1); t.Byte(names.FindIndex(x => string.Equals(x, tables[i], StringComparison.OrdinalIgnoreCase)) + 1);
+                    t.Byte((key[i] ? 0x08 : 0) | (different ? 0x20 : 0));
+                    if (different) t.BVarChar(columns[i]);
+                }
+            });
         }
 
         public void TypeInfo(Column c)

@@ -25,18 +25,20 @@ Public Class LedgerTests
             Dim ledger As Form = main.MdiChildren.Single(Function(f) f.GetType().Name = "frmTestLedger")
 
             Press(ledger, Keys.Alt Or Keys.C)
-            ledger.Controls.Find("txtName", True).Single().Text = "Kiran Traders"
+            ledger.Controls.Find("txtName", True).Single(Function(c) c.Visible).Text = "Kiran Traders"
             Press(ledger, Keys.Control Or Keys.A)
             Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM LEDGER WHERE Name = 'Kiran Traders'").Rows.Count)
 
+            Dim seen As New List(Of String)
             Dim t As New Timer With {.Interval = 200}
             AddHandler t.Tick, Sub()
                                    Dim box As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
-                                   If box IsNot Nothing Then t.Stop() : box.DialogResult = DialogResult.Yes
+                                   If box IsNot Nothing Then seen.Add(box.GetType().Name & ":" & String.Join(" ", box.Controls.Cast(Of Control)().Select(Function(c) c.Text))) : box.DialogResult = DialogResult.Yes
                                End Sub
             t.Start()
             Press(ledger, Keys.Alt Or Keys.D)
             t.Dispose()
+            Assert.True(seen.Count = 1, String.Join(" // ", seen))
             Assert.Equal(0, db.Query("HomeCo", "SELECT ID FROM LEDGER WHERE Name = 'Kiran Traders'").Rows.Count)
         Finally
             main.Hide()
