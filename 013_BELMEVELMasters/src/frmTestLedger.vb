@@ -418,6 +418,7 @@ Partial Public Class frmTestLedger
 
         FillServiceTaxCombo()
         cboTypeOfDutyTax.DataSource = [Enum].GetValues(GetType(eTypeOfDutyTax))
+        cmbDrCr.Items.AddRange(New Object() {"Dr", "Cr"})
 
         ''reintroducing old style 
         initializationTable = New DBMisc().GetDataTableSQL("SELECT ID, Name FROM Ledger")

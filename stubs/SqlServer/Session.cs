@@ -29,6 +29,8 @@ namespace SqlServer
         public string Database { get; private set; }
         int tranCount;
         bool nocount;
+        // SET NO_BROWSETABLE ON (SqlCommandBuilder's key-info query): results name their base table and key columns.
+        bool browse;
         long rowcount;
         int lastError;
         Dictionary<string, Variable> vars = new Dictionary<string, Variable>(StringComparer.OrdinalIgnoreCase);
@@ -154,7 +156,7 @@ namespace SqlServer
         public void Reset()
         {
             if (tranCount > 0) { try { Exec("ROLLBACK"); } catch (SqliteException) { } tranCount = 0; }
-            nocount = false; vars.Clear();
+            nocount = false; browse = false; vars.Clear();
             if (!Database.Equals(loginDatabase, StringComparison.OrdinalIgnoreCase)) Connect(loginDatabase);
         }
 
@@ -385,6 +387,7 @@ namespace SqlServer
                 case "SET":
                     if (b != null && b.Kind == TokKind.Var) { SetVar(t); return; }
                     if (b != null && b.Is("NOCOUNT")) nocount = t.Count > 2 && t[2].Is("ON");
+                    if (b != null && b.Is("NO_BROWSETABLE")) browse = t.Count > 2 && t[2].Is("ON");
                     return;
                 case "PRINT": w.Message(false, 0, 0, Functions.ToText(Eval(t.GetRange(1, t.Count - 1))) ?? "", null); return;
                 case "RAISERROR":
@@ -621,7 +624,7 @@ namespace SqlServer
             using (var cmd = Command(t))
             using (var r = cmd.ExecuteReader())
             {
-                if (r.FieldCount > 0) { rowcount = Results.Write(w, r, inProc, nocount, DeclaredType, AggregateHints(t)); return; }
+                if (r.FieldCount > 0) { rowcount = Results.Write(w, r, inProc, nocount, DeclaredType, AggregateHints(t), browse); return; }
                 while (r.Read()) { }
                 rowcount = Math.Max(0, r.RecordsAffected);
                 w.Done(inProc ? 0xFF : 0xFD, TdsWriter.DoneMore | (nocount ? 0 : TdsWriter.DoneCount), curCmd, rowcount);
