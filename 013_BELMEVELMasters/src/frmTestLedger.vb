@@ -81,8 +81,8 @@ Partial Public Class frmTestLedger
     Private mDataTables As New LedgerTables
 
     ''' <summary>
-    ''' The lookup tables of the screen's lists: the interest calculation methods (Name, ID) and
-    ''' the closing balances.
+    ''' The lookup tables of the screen's lists: the interest calculation methods (Name, ID: the
+    ''' interest styles) and the closing balances.
     ''' </summary>
     Private NotInheritable Class LedgerTables
         Public ReadOnly CalculationMethodDataTable As New DataTable
@@ -91,6 +91,9 @@ Partial Public Class frmTestLedger
         Public Sub New()
             CalculationMethodDataTable.Columns.Add("Name", GetType(String))
             CalculationMethodDataTable.Columns.Add("ID", GetType(Integer))
+            For Each style As eStyle In [Enum].GetValues(GetType(eStyle))
+                CalculationMethodDataTable.Rows.Add(style.ToString(), CInt(style))
+            Next
         End Sub
     End Class
 
@@ -243,7 +246,7 @@ Partial Public Class frmTestLedger
 
         ' The new template gets a fresh Guid as its key and ID 0. gId at the end reads that ID
         ' back through RDo.Ledger.
-        ledger = ledger.CreateNewTemplate(Nothing)
+        ledger = New LedgerView().CreateLedger()
 
         'key var
         ledger.Guid = System.Guid.NewGuid().ToString
@@ -342,6 +345,7 @@ Partial Public Class frmTestLedger
 
         DeleteTemporaryAddress()
         TransactionBase.DeleteAllFromItemsWhoseAliasIsTheseIDs(mID, eFeatures.efLedger)
+        RDo.Ledger.Delete()
 
 
         ' The tab is closed only when this form is both the active sheet and visible. Both names
@@ -413,6 +417,8 @@ Partial Public Class frmTestLedger
         AttachFormEvents = False
 
         FillServiceTaxCombo()
+        cboTypeOfDutyTax.DataSource = [Enum].GetValues(GetType(eTypeOfDutyTax))
+        cmbDrCr.Items.AddRange(New Object() {"Dr", "Cr"})
 
         ''reintroducing old style 
         initializationTable = New DBMisc().GetDataTableSQL("SELECT ID, Name FROM Ledger")
@@ -496,6 +502,8 @@ Partial Public Class frmTestLedger
             temprow.Item("ParentID") = .ParentID
             temprow.Item("ExciseDetailsID") = .ExCiseDetailsID
             temprow.Item("Alias") = .Alias
+            temprow.Item("Opening Balance") = .OpBalance
+            temprow.Item("Dr/Cr") = 0
         End With
         mLedgerDataTable.Rows.Add(temprow)
     End Sub
@@ -819,8 +827,10 @@ Partial Public Class frmTestLedger
                 Return False
             End If
         End If
-
-
+        ledger.Name = txtName.Text
+        ledger.Save()
+        LastSavedRecordID = ledger.ID
+        Return True
     End Function
 
 

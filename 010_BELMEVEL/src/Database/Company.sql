@@ -1026,3 +1026,19 @@ GO
 -- The payroll gallery's entries (003 frmPayrollGalleryNew reads them: menu ID, caption, feature, event, parent menu).
 CREATE TABLE tblRightsMenus (fldID nvarchar(100) NOT NULL PRIMARY KEY, fldText nvarchar(255) NULL, fldFeature nvarchar(100) NULL, fldEvent nvarchar(255) NULL, fldParentMenu nvarchar(100) NULL)
 GO
+
+-- The ledger's own columns (013 Ledger, frmTestLedger: the ledger rows the screen saves).
+ALTER TABLE LEDGER ADD BankDetailsID int NULL
+GO
+ALTER TABLE LEDGER ADD GroupsID int NULL
+GO
+ALTER TABLE LEDGER ADD InterestDetailsRangeID int NULL
+GO
+ALTER TABLE LEDGER ADD LastModifiedBy nvarchar(255) NULL
+GO
+ALTER TABLE LEDGER ADD ExCiseDetailsID int NULL
+GO
+ALTER TABLE LEDGER ADD GroupNo int NULL
+GO
+ALTER TABLE LEDGER ADD GUID nvarchar(50) NULL
+GO
