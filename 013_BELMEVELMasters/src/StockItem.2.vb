@@ -584,15 +584,15 @@ Public Class StockItemView
 
 #Region "Constructor"
     Public Sub New(ByVal bLoadAllData As Boolean)
-        MyBase.New(Nothing, Nothing)
+        MyBase.New("tblStockItem", "ID", bLoadAllData)
     End Sub
 
     Public Sub New()
-        MyBase.New(Nothing, Nothing)
+        MyBase.New("tblStockItem", "ID")
     End Sub
 
     Public Sub New(ByVal sFilter As String)
-        MyBase.New(Nothing, Nothing)
+        MyBase.New("tblStockItem", "ID", sFilter)
     End Sub
 #End Region
 
@@ -602,7 +602,7 @@ Public Class StockItemView
     ''' Creates a new StockItem entity for storage in this view
     ''' </summary>
     Public Function CreateStockItem() As IStockItem Implements IStockItemView.CreateStockItem
-        Return Nothing
+        Return New StockItem(Me)
     End Function
 
     ''' <summary>

@@ -1162,8 +1162,7 @@ Imports TPPIAPI
     ''' Saves the item
     ''' </summary>
     Public Overrides Sub Save()
-
-
+        m_view.UpdateBaseView(Me)
     End Sub
 
 
@@ -1180,6 +1179,8 @@ Imports TPPIAPI
     ''' </summary>
     ''' <returns>An instance of StockItemView object</returns>
     Protected Overrides Function GetView() As IBaseView
+        If m_view Is Nothing Then m_view = New StockItemView
+        Return m_view
     End Function
 
 

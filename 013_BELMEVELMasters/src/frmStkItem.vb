@@ -878,7 +878,13 @@ Partial Public Class frmStkItem
 #Region " Save "
 
     Public Function Save() As Boolean Implements IDataEntry.Save
-
+        stockItem.Name = txtName.Text
+        stockItem.PartNumber = txtPartNo.Text
+        stockItem.Description = txtDesc.Text
+        stockItem.Remarks = txtRemarks.Text
+        stockItem.Save()
+        LastSavedRecordID = stockItem.PrimaryKey
+        Return True
     End Function
 
 #End Region
@@ -894,8 +900,7 @@ Partial Public Class frmStkItem
 #Region " CreateNew "
 
     Public Sub CreateNew() Implements IDataEntry.CreateNew
-
-
+        stockItem = New StockItemView().CreateStockItem()
     End Sub
 
 #End Region

@@ -1042,3 +1042,9 @@ ALTER TABLE LEDGER ADD GroupNo int NULL
 GO
 ALTER TABLE LEDGER ADD GUID nvarchar(50) NULL
 GO
+ALTER TABLE tblStockItem ADD Partnumber nvarchar(255) NULL
+GO
+ALTER TABLE tblStockItem ADD Description nvarchar(255) NULL
+GO
+ALTER TABLE tblStockItem ADD Remarks nvarchar(255) NULL
+GO
