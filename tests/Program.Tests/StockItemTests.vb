@@ -21,8 +21,9 @@ Public Class StockItemTests
             Dim item As Form = main.MdiChildren.Single(Function(f) f.GetType().Name = "frmStkItem")
             Dim press As MethodInfo = item.GetType().GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance)
             press.Invoke(item, New Object() {New Message, Keys.Alt Or Keys.C})
-            item.Controls.Find("txtName", True).Single(Function(c) c.Visible).Text = "Steel Rod"
-            item.Controls.Find("txtPartNo", True).Single().Text = "SR-8"
+            Dim field As Func(Of String, Control) = Function(n) CType(item.GetType().GetProperty(n, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.DeclaredOnly).GetValue(item), Control)
+            field("txtName").Text = "Steel Rod"
+            field("txtPartNo").Text = "SR-8"
             press.Invoke(item, New Object() {New Message, Keys.Control Or Keys.A})
             Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM tblStockItem WHERE Name = 'Steel Rod' AND Partnumber = 'SR-8'").Rows.Count)
         Finally
