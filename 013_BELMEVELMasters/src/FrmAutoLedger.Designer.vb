@@ -16,6 +16,16 @@ Partial Class FrmAutoLedger
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
+    'NOTE: The following procedure is required by the Windows Form Designer
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.tlAccounts = New DevExpress.XtraTreeList.TreeList With {.Dock = System.Windows.Forms.DockStyle.Fill}
+        Me.pbStatus = New DevExpress.XtraEditors.ProgressBarControl With {.Dock = System.Windows.Forms.DockStyle.Bottom}
+        Me.cmdGenerate = New DevExpress.XtraEditors.SimpleButton With {.Dock = System.Windows.Forms.DockStyle.Bottom, .Text = "Generate"}
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.tlAccounts, Me.pbStatus, Me.cmdGenerate})
+        Me.Text = "Auto Create Ledgers"
+    End Sub
+
     Private WithEvents CheckBoxImage As System.Windows.Forms.ImageList
     Friend WithEvents tlAccounts As DevExpress.XtraTreeList.TreeList
     Friend WithEvents cmdGenerate As DevExpress.XtraEditors.SimpleButton

@@ -71,6 +71,8 @@ Public Class MasterFactory
             Case WID.Masters.ManufacturingProcess.MachineDefinition : Return GetType(frmMachineDefinition)
             Case WID.Masters.ManufacturingProcess.WorkCenter : Return GetType(frmWorkCenter)
             Case WID.Masters.ManufacturingProcess.Sequence : Return GetType(frmSequence)
+            Case WID.Others.Import : Return GetType(frmImportFromExcel)
+            Case WID.Others.Export : Return GetType(frmExportToExcel)
         End Select
         Return Nothing
     End Function

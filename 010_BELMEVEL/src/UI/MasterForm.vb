@@ -13,7 +13,8 @@ Namespace UI
 
         Private WithEvents lvMasters As New ListView With {.Dock = DockStyle.Fill, .View = View.List, .MultiSelect = False, .Sorting = SortOrder.Ascending}
 
-        ''' <summary>Lists every master screen the masters part opens (MasterFactory), by its window ID in WID.Masters.</summary>
+        ''' <summary>Lists every master screen the masters part opens (MasterFactory), by its window ID in WID.Masters, the Excel import/export
+        ''' screens (WID.Others) and the master tools that have no window ID, by their name.</summary>
         Public Sub New()
             Text = "Masters"
             Controls.Add(lvMasters)
@@ -26,11 +27,23 @@ Namespace UI
                     End If
                 Next
             Next
+            lvMasters.Items.Add(New ListViewItem("Others: Import") With {.Tag = WID.Others.Import})
+            lvMasters.Items.Add(New ListViewItem("Others: Export") With {.Tag = WID.Others.Export})
+            For Each t As Type In New Type() {GetType(BELMEVEL.Masters.frmEditMasters), GetType(BELMEVEL.Masters.FrmAutoLedger), GetType(BELMEVEL.Masters.FrmAutoUnitOfMeasurement)}
+                lvMasters.Items.Add(New ListViewItem(t.Name) With {.Tag = t})
+            Next
         End Sub
 
         ''' <summary>Opens the chosen master screen (double click or Enter).</summary>
         Private Sub lvMasters_ItemActivate(ByVal sender As Object, ByVal e As EventArgs) Handles lvMasters.ItemActivate
             If lvMasters.SelectedItems.Count = 0 Then Exit Sub
+            Dim t As Type = TryCast(lvMasters.SelectedItems(0).Tag, Type)
+            If t IsNot Nothing Then
+                Dim f As Form = CType(Activator.CreateInstance(t), Form)
+                f.MdiParent = MdiParent
+                f.Show()
+                Exit Sub
+            End If
             Call New BELMEVEL.Masters.MasterFactory().Show(CStr(lvMasters.SelectedItems(0).Tag))
         End Sub
 
