@@ -42,6 +42,8 @@ Friend Class frmAttachments
     End Sub
 
     Public Sub New(ByRef e As ILedger)
+        InitializeComponent()
+        OwnerEntity = e
 
     End Sub
 

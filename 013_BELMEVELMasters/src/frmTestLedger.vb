@@ -1628,6 +1628,7 @@ Partial Public Class frmTestLedger
     End Sub
 
     Public Sub ShowAddress(Optional ByVal ModeCA As eSaveModeType = eSaveModeType.eCreate, Optional ByVal ID As Integer = 0)
+        Call New frmAddress(RDo.Ledger).ShowDialog(Me)
 
     End Sub
 
@@ -1681,6 +1682,7 @@ Partial Public Class frmTestLedger
     End Sub
 
     Private Function setCreditLimit(ByVal sValue As String) As String
+        Call New frmCreditLimit().ShowDialog(Me)
 
         Return String.Empty
     End Function
@@ -1752,11 +1754,13 @@ Partial Public Class frmTestLedger
 
     End Sub
 
-    Private Sub cmdOpenAttachments_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdOpenAttachments_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOpenAttachments.Click
+        Call New frmShowLedgerAttachments(RDo.Ledger).ShowDialog(Me)
 
     End Sub
 
-    Private Sub btnPicture_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPicture_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPicture.Click
+        Call New frmAttachments(RDo.Ledger).ShowDialog(Me)
 
     End Sub
 
