@@ -9,7 +9,7 @@ using DevExpress.XtraEditors.Repository;
 
 namespace DevExpress.XtraEditors
 {
-    public class TextEdit : TextBox
+    public class TextEdit : TextBox, ISupportInitialize
     {
         private readonly RepositoryItemTextEdit properties;
 
@@ -30,6 +30,8 @@ namespace DevExpress.XtraEditors
         public event EventHandler EditValueChanged;
         public string ErrorText { get; set; }
         public bool IsModified { get { return Modified; } set { Modified = value; } }
+        public void BeginInit() { }
+        public void EndInit() { }
 
         public virtual object EditValue
         {
