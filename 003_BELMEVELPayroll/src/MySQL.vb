@@ -16,10 +16,6 @@ Public Module MySQL
 
     ''' <summary>The rows of sql's result.</summary>
     Public Function GetDataTable(ByVal sql As String) As DataTable
-        Dim table As New DataTable()
-        Using da As New SqlDataAdapter(sql, BELMEVEL.Constants.strConn)
-            da.Fill(table)
-        End Using
-        Return table
+        Return New BELMEVEL.DBMisc().GetDataTableSQL(sql)
     End Function
 End Module
