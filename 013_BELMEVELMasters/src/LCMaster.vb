@@ -288,7 +288,8 @@ Public Class LCMaster
     End Function
 
     Private Function InternalSave() As Boolean
-        MyBase.Save()
+        SaveEntity(Me)
+        m_view.UpdateBaseView(Me)
         Return True
     End Function
 
@@ -418,7 +419,9 @@ Public Class LCMaster
 
     ''' <summary>The rows of this LC's transaction details (its TransactionDetails view's table).</summary>
     Public Function GetTransactionDetails() As DataTable Implements ILCMaster.GetTransactionDetails
-        Return TransactionDetails.DataTable
+        Dim details As ILCTransactionDetailsView = TransactionDetails
+        If details Is Nothing Then Return Nothing
+        Return details.DataTable
     End Function
 #End Region
 
@@ -438,15 +441,15 @@ Public Class LCMasterView
 #Region " Constructors "
 
     Public Sub New(ByVal bLoadAllData As Boolean)
-        MyBase.New(Nothing, Nothing)
+        MyBase.New("tblLCMaster", "iLCMasterId", bLoadAllData)
     End Sub
 
     Public Sub New()
-        MyBase.New(Nothing, Nothing)
+        MyBase.New("tblLCMaster", "iLCMasterId")
     End Sub
 
     Public Sub New(ByVal sFilter As String)
-        MyBase.New(Nothing, Nothing)
+        MyBase.New("tblLCMaster", "iLCMasterId", sFilter)
     End Sub
 
 #End Region

@@ -43,6 +43,7 @@ Partial Class frmLCIndentInformation
         Me.Label7 = New System.Windows.Forms.Label
         Me.cmbCurrency = New Landevel.UI.XpLookUpComboBox
         Me.lblHeading = New System.Windows.Forms.Label
+        Me.grd = New GridExtensions.DataEntryGrid
         Me.TableLayoutPanel1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -269,11 +270,19 @@ Partial Class frmLCIndentInformation
         Me.lblHeading.TabIndex = 48
         Me.lblHeading.Text = "LC INDENT DETAILS"
         '
+        'grd
+        '
+        Me.grd.Location = New System.Drawing.Point(14, 180)
+        Me.grd.Name = "grd"
+        Me.grd.Size = New System.Drawing.Size(641, 200)
+        Me.grd.TabIndex = 5
+        '
         'frmLCIndentInformation
         '
         Me.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.ClientSize = New System.Drawing.Size(668, 181)
+        Me.ClientSize = New System.Drawing.Size(668, 390)
         Me.Controls.Add(Me.TableLayoutPanel1)
+        Me.Controls.Add(Me.grd)
         Me.Controls.Add(Me.lblHeading)
         Me.DoubleBuffered = True
         Me.Name = "frmLCIndentInformation"

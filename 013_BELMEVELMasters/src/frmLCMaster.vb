@@ -48,15 +48,16 @@ Partial Public Class frmLCMaster
 #Region " Constructor "
 
     Public Sub New()
-
+        InitializeComponent()
     End Sub
 
 #End Region
 
 #Region "Load form"
 
-    Private Sub frmLCMaster_Load(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
-
+    Private Sub frmLCMaster_Load(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Load
+        view = New LCMasterView()
+        CreateNew()
     End Sub
 
     Private Sub FeaturesChanged() Implements ITrackFeatures.FeaturesChanged
@@ -68,7 +69,15 @@ Partial Public Class frmLCMaster
     End Sub
 
     Public Sub CreateNew() Implements IDataEntry.CreateNew
-
+        sLCMaster = view.CreateLCMaster()
+        ViewLCMaster.ID = 0
+        ViewLCMaster.dtLCDt = Nothing
+        txtName.Text = ""
+        chkIndentInformation.Checked = False
+        chkTransactionDetails.Checked = False
+        chkMaterialReceivingDetails.Checked = False
+        chkCostingDetails.Checked = False
+        ModeCA = eSaveModeType.Create
     End Sub
     Private Sub CancelEntry() Implements IDataEntry.CancelEntry
 
@@ -83,13 +92,26 @@ Partial Public Class frmLCMaster
 
     End Sub
     Private Function InternalSave() As Boolean
-
+        Try
+            sLCMaster.LCName = txtName.Text
+            sLCMaster.MaintainIndentInformation = chkIndentInformation.Checked
+            sLCMaster.MaintainLCTransactionDetails = chkTransactionDetails.Checked
+            sLCMaster.MaintainMaterialReceivingDetails = chkMaterialReceivingDetails.Checked
+            sLCMaster.MaintainCostingDetails = chkCostingDetails.Checked
+            sLCMaster.Save()
+            ViewLCMaster.ID = sLCMaster.PrimaryKey
+            LastSavedRecordID = ViewLCMaster.ID
+        Catch ex As Exception
+            ShowErrorMessage(ex.Message)
+            Return False
+        End Try
+        Return True
     End Function
     Private Function InternalSaveAs(ByVal newName As String) As Boolean
 
     End Function
     Public Function Save() As Boolean Implements IDataEntry.Save
-
+        Return InternalSave()
     End Function
     Public Function SaveAs() As Boolean Implements IDataEntry.SaveAs
 
@@ -169,8 +191,8 @@ Partial Public Class frmLCMaster
 
 #Region "chkCostingDetails"
 
-    Private Sub chkCostingDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+    Private Sub chkCostingDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkCostingDetails.Click
+        If chkCostingDetails.Checked Then ShowCostingDetailsForm()
     End Sub
 
     Private Sub chkCostingDetails_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -187,8 +209,8 @@ Partial Public Class frmLCMaster
 
 #Region "chkIndentInformation"
 
-    Private Sub chkIndentInformation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+    Private Sub chkIndentInformation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkIndentInformation.Click
+        If chkIndentInformation.Checked Then ShowIndentInformationForm()
     End Sub
     Private Sub chkIndentInformation_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
 
@@ -204,8 +226,8 @@ Partial Public Class frmLCMaster
 
 #Region "chkMaterialReceivingDetails"
 
-    Private Sub chkMaterialReceivingDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+    Private Sub chkMaterialReceivingDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkMaterialReceivingDetails.Click
+        If chkMaterialReceivingDetails.Checked Then ShowMaterialReceivingDetailsForm()
     End Sub
     Private Sub chkMaterialReceivingDetails_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
@@ -220,8 +242,8 @@ Partial Public Class frmLCMaster
 
 #Region "chkTransactionDetails"
 
-    Private Sub chkTransactionDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+    Private Sub chkTransactionDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkTransactionDetails.Click
+        If chkTransactionDetails.Checked Then ShowTransactionDetailsForm()
     End Sub
     Private Sub chkTransactionDetails_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
 
@@ -270,6 +292,9 @@ Partial Public Class frmLCMaster
 #Region "Costing Details"
 
     Private Sub ShowCostingDetailsForm()
+        Dim frm As New frmLCCostingDetails
+        frm.LC = sLCMaster
+        frm.ShowDialog(Me)
     End Sub
 
 #End Region
@@ -277,6 +302,10 @@ Partial Public Class frmLCMaster
 #Region "Material Receiving Details"
 
     Private Sub ShowMaterialReceivingDetailsForm()
+        Dim frm As New frmLCMaterialReceivingDetails
+        frm.LC = sLCMaster
+        frm.ShowDialog(Me)
+        frm.GetData()
     End Sub
 
 #End Region
@@ -284,7 +313,9 @@ Partial Public Class frmLCMaster
 #Region "Transaction Details"
 
     Private Sub ShowTransactionDetailsForm()
-
+        Dim frm As New frmLCTransactionDetails
+        frm.LC = sLCMaster
+        frm.ShowDialog(Me)
     End Sub
 
 #End Region
@@ -292,7 +323,10 @@ Partial Public Class frmLCMaster
 #Region "Indent Information"
 
     Private Sub ShowIndentInformationForm()
-
+        Dim frm As New frmLCIndentInformation
+        frm.LC = sLCMaster
+        frm.ShowDialog(Me)
+        frm.GetData()
     End Sub
 
 #End Region

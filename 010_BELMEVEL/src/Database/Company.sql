@@ -1048,3 +1048,45 @@ ALTER TABLE tblStockItem ADD Description nvarchar(255) NULL
 GO
 ALTER TABLE tblStockItem ADD Remarks nvarchar(255) NULL
 GO
+
+-- M16 letters of credit (013 LCMaster, frmLCMaster, frmLCMaterialReceivingDetails): the LC's own columns, named after the entity's properties it saves.
+ALTER TABLE tblLCMaster ADD LCName nvarchar(255) NULL
+GO
+ALTER TABLE tblLCMaster ADD MaintainIndentInformation bit NOT NULL DEFAULT 0
+GO
+ALTER TABLE tblLCMaster ADD MaintainLCTransactionDetails bit NOT NULL DEFAULT 0
+GO
+ALTER TABLE tblLCMaster ADD MaintainMaterialReceivingDetails bit NOT NULL DEFAULT 0
+GO
+ALTER TABLE tblLCMaster ADD MaintainCostingDetails bit NOT NULL DEFAULT 0
+GO
+ALTER TABLE tblLCMaster ADD GoodReceivedQty decimal(18,4) NULL
+GO
+ALTER TABLE tblLCMaster ADD CurrencyRate decimal(18,6) NULL
+GO
+ALTER TABLE tblLCMaster ADD LocalCurrency int NULL
+GO
+ALTER TABLE tblLCMaster ADD CommInvoiceQty decimal(18,4) NULL
+GO
+ALTER TABLE tblLCMaster ADD CommInvoiceValue decimal(18,4) NULL
+GO
+ALTER TABLE tblLCMaster ADD CustomInvoiceValue decimal(18,4) NULL
+GO
+ALTER TABLE tblLCMaster ADD BillOfEntryNo nvarchar(100) NULL
+GO
+ALTER TABLE tblLCMaster ADD InvCoverNoteNo nvarchar(100) NULL
+GO
+ALTER TABLE tblLCMaster ADD BLAWBCNNo nvarchar(100) NULL
+GO
+ALTER TABLE tblLCMaster ADD PortOfLoading nvarchar(255) NULL
+GO
+ALTER TABLE tblLCMaster ADD CFCompany nvarchar(255) NULL
+GO
+ALTER TABLE tblLCMaster ADD VesselName nvarchar(255) NULL
+GO
+ALTER TABLE tblLCMaster ADD VoyageNo nvarchar(100) NULL
+GO
+ALTER TABLE tblLCMaster ADD CommercialInvNo nvarchar(100) NULL
+GO
+ALTER TABLE tblLCMaster ADD CurrencyName nvarchar(100) NULL
+GO
