@@ -53,7 +53,7 @@ Partial Class frmLCIndentInformation
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 18.0!))
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 225.0!))
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 300.0!))
-        Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 11.0!))
+        Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 160.0!))
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
         Me.TableLayoutPanel1.Controls.Add(Me.txtTotalIndentQty, 2, 7)
         Me.TableLayoutPanel1.Controls.Add(Me.txtNameOfMaterials, 2, 1)
@@ -88,7 +88,7 @@ Partial Class frmLCIndentInformation
         Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
         Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
         Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
-        Me.TableLayoutPanel1.Size = New System.Drawing.Size(641, 139)
+        Me.TableLayoutPanel1.Size = New System.Drawing.Size(900, 216)
         Me.TableLayoutPanel1.TabIndex = 7
         '
         'txtTotalIndentQty
@@ -110,7 +110,7 @@ Partial Class frmLCIndentInformation
         '
         Me.Label13.Location = New System.Drawing.Point(21, 3)
         Me.Label13.Name = "Label13"
-        Me.Label13.Size = New System.Drawing.Size(219, 13)
+        Me.Label13.Size = New System.Drawing.Size(219, 17)
         Me.Label13.TabIndex = 43
         Me.Label13.Text = "#Name Of Commodity (Material):"
         '
@@ -125,7 +125,7 @@ Partial Class frmLCIndentInformation
         '
         Me.Label2.Location = New System.Drawing.Point(21, 26)
         Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(219, 13)
+        Me.Label2.Size = New System.Drawing.Size(219, 17)
         Me.Label2.TabIndex = 73
         Me.Label2.Text = "Proforma Invoice No:"
         '
@@ -133,7 +133,7 @@ Partial Class frmLCIndentInformation
         '
         Me.Label3.Location = New System.Drawing.Point(323, 26)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(228, 13)
+        Me.Label3.Size = New System.Drawing.Size(228, 17)
         Me.Label3.TabIndex = 74
         Me.Label3.Text = "Proforma Invoice Date:"
         '
@@ -141,7 +141,7 @@ Partial Class frmLCIndentInformation
         '
         Me.Label4.Location = New System.Drawing.Point(21, 49)
         Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(219, 13)
+        Me.Label4.Size = New System.Drawing.Size(219, 17)
         Me.Label4.TabIndex = 75
         Me.Label4.Text = "#LC Opening Date:"
         '
@@ -149,7 +149,7 @@ Partial Class frmLCIndentInformation
         '
         Me.Label5.Location = New System.Drawing.Point(323, 49)
         Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(228, 13)
+        Me.Label5.Size = New System.Drawing.Size(228, 17)
         Me.Label5.TabIndex = 76
         Me.Label5.Text = "#Indentors Name:"
         '
@@ -172,7 +172,7 @@ Partial Class frmLCIndentInformation
         '
         Me.Label14.Location = New System.Drawing.Point(21, 72)
         Me.Label14.Name = "Label14"
-        Me.Label14.Size = New System.Drawing.Size(219, 13)
+        Me.Label14.Size = New System.Drawing.Size(219, 17)
         Me.Label14.TabIndex = 80
         Me.Label14.Text = "Supplier Name:"
         '
@@ -180,7 +180,7 @@ Partial Class frmLCIndentInformation
         '
         Me.Label15.Location = New System.Drawing.Point(323, 49)
         Me.Label15.Name = "Label15"
-        Me.Label15.Size = New System.Drawing.Size(228, 13)
+        Me.Label15.Size = New System.Drawing.Size(228, 17)
         Me.Label15.TabIndex = 81
         Me.Label15.Text = "#Indentors Name:"
         '
@@ -188,7 +188,7 @@ Partial Class frmLCIndentInformation
         '
         Me.Label16.Location = New System.Drawing.Point(21, 72)
         Me.Label16.Name = "Label16"
-        Me.Label16.Size = New System.Drawing.Size(219, 13)
+        Me.Label16.Size = New System.Drawing.Size(219, 17)
         Me.Label16.TabIndex = 82
         Me.Label16.Text = "Supplier Name:"
         '
@@ -217,7 +217,7 @@ Partial Class frmLCIndentInformation
         '
         Me.Label6.Location = New System.Drawing.Point(21, 95)
         Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(219, 13)
+        Me.Label6.Size = New System.Drawing.Size(219, 17)
         Me.Label6.TabIndex = 84
         Me.Label6.Text = "Total Quantity:"
         '
@@ -225,7 +225,7 @@ Partial Class frmLCIndentInformation
         '
         Me.Label1.Location = New System.Drawing.Point(21, 120)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(219, 13)
+        Me.Label1.Size = New System.Drawing.Size(219, 17)
         Me.Label1.TabIndex = 85
         Me.Label1.Text = "Total Indent Qty:"
         '
@@ -233,21 +233,21 @@ Partial Class frmLCIndentInformation
         '
         Me.lblTotalQuantity.Location = New System.Drawing.Point(557, 93)
         Me.lblTotalQuantity.Name = "lblTotalQuantity"
-        Me.lblTotalQuantity.Size = New System.Drawing.Size(81, 13)
+        Me.lblTotalQuantity.Size = New System.Drawing.Size(81, 17)
         Me.lblTotalQuantity.TabIndex = 86
         '
         'lblTotalValue
         '
         Me.lblTotalValue.Location = New System.Drawing.Point(246, 93)
         Me.lblTotalValue.Name = "lblTotalValue"
-        Me.lblTotalValue.Size = New System.Drawing.Size(81, 13)
+        Me.lblTotalValue.Size = New System.Drawing.Size(81, 17)
         Me.lblTotalValue.TabIndex = 87
         '
         'Label7
         '
         Me.Label7.Location = New System.Drawing.Point(323, 3)
         Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(228, 13)
+        Me.Label7.Size = New System.Drawing.Size(228, 17)
         Me.Label7.TabIndex = 95
         Me.Label7.Text = "Currency:"
         '
@@ -272,15 +272,15 @@ Partial Class frmLCIndentInformation
         '
         'grd
         '
-        Me.grd.Location = New System.Drawing.Point(14, 180)
+        Me.grd.Location = New System.Drawing.Point(14, 257)
         Me.grd.Name = "grd"
-        Me.grd.Size = New System.Drawing.Size(641, 200)
+        Me.grd.Size = New System.Drawing.Size(900, 200)
         Me.grd.TabIndex = 5
         '
         'frmLCIndentInformation
         '
         Me.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.ClientSize = New System.Drawing.Size(668, 390)
+        Me.ClientSize = New System.Drawing.Size(928, 467)
         Me.Controls.Add(Me.TableLayoutPanel1)
         Me.Controls.Add(Me.grd)
         Me.Controls.Add(Me.lblHeading)
