@@ -1,0 +1,71 @@
+Imports System.Reflection
+Imports BELMEVEL
+Imports BELMEVEL.UI
+
+''' <summary>The letter-of-credit master (013 frmLCMaster) and its detail screens on the company database HomeCo.</summary>
+<Collection("Company")>
+Public Class LCMasterTests
+    Private ReadOnly db As CompanyDatabaseFixture
+
+    Public Sub New(ByVal fixture As CompanyDatabaseFixture)
+        db = fixture
+    End Sub
+
+    Private Shared Function OpenLCMaster(ByVal main As MDIMain) As Form
+        main.Show()
+        Application.DoEvents()
+        Call New BELMEVEL.Masters.MasterFactory().Show(WID.Masters.LCManagement.LCMaster)
+        Return main.MdiChildren.Single(Function(f) f.GetType().Name = "frmLCMaster")
+    End Function
+
+    Private Shared Function Field(ByVal frm As Form, ByVal name As String) As Control
+        Return CType(frm.GetType().GetProperty(name, BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.DeclaredOnly).GetValue(frm), Control)
+    End Function
+
+    <Fact>
+    Public Sub LCMasterSavesANewLCRow()
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            Dim lc As Form = OpenLCMaster(main)
+            Assert.Equal("Name", Field(lc, "lblName").Text)
+            Dim press As MethodInfo = lc.GetType().GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance)
+            press.Invoke(lc, New Object() {New Message, Keys.Alt Or Keys.C})
+            Field(lc, "txtName").Text = "Import LC 7"
+            CType(Field(lc, "chkCostingDetails"), CheckBox).Checked = True
+            press.Invoke(lc, New Object() {New Message, Keys.Control Or Keys.A})
+            Assert.Equal(1, db.Query("HomeCo", "SELECT iLCMasterId FROM tblLCMaster WHERE LCName = 'Import LC 7' AND MaintainCostingDetails = 1 AND MaintainIndentInformation = 0").Rows.Count)
+        Finally
+            main.Hide()
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TickingAMaintainFlagOpensItsDetailsScreen()
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            Dim lc As Form = OpenLCMaster(main)
+            Dim seen As New List(Of String)
+            Dim t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
+                                       seen.Add(box.GetType().Name & ":" & String.Join(",", box.Controls.Cast(Of Control)().SelectMany(Function(c) c.Controls.Cast(Of Control)()).OfType(Of Label)().Select(Function(l) l.Text).Take(1)))
+                                       box.Close()
+                                   Next
+                               End Sub
+            t.Start()
+            Dim click As MethodInfo = GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance)
+            For Each flag As String In {"chkIndentInformation", "chkTransactionDetails", "chkMaterialReceivingDetails", "chkCostingDetails"}
+                click.Invoke(Field(lc, flag), New Object() {EventArgs.Empty})
+            Next
+            t.Dispose()
+            Assert.Contains("frmLCIndentInformation:#Name Of Commodity (Material):", seen)
+            Assert.Contains("frmLCTransactionDetails:LC TRANSACTION DETAILS", seen)
+            Assert.Contains("frmLCMaterialReceivingDetails:Goods Received Qty", seen)
+            Assert.Contains("frmLCCostingDetails:Bank Commission", seen)
+        Finally
+            main.Hide()
+            main.Dispose()
+        End Try
+    End Sub
+End Class
