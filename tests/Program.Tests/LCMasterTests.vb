@@ -68,4 +68,34 @@ Public Class LCMasterTests
             main.Dispose()
         End Try
     End Sub
+    <Fact>
+    Public Sub MaterialReceivingDetailsAreSavedWithTheLC()
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            Dim lc As Form = OpenLCMaster(main)
+            Dim press As MethodInfo = lc.GetType().GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance)
+            press.Invoke(lc, New Object() {New Message, Keys.Alt Or Keys.C})
+            Field(lc, "txtName").Text = "Import LC 8"
+            Dim t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   Dim box As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
+                                   If box Is Nothing Then Return
+                                   If box.GetType().Name = "frmLCMaterialReceivingDetails" Then
+                                       For Each n As String In {"txtGoodsReceivedQty", "txtCurrencyRate", "txtCommInvoiceQty", "txtCommInvoiceValue", "txtCustomInvoiceValue", "txtInsuranceAmount"}
+                                           Field(box, n).Text = "120"
+                                       Next
+                                       Field(box, "txtVesselName").Text = "MV Star"
+                                   End If
+                                   box.Close()
+                               End Sub
+            t.Start()
+            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Field(lc, "chkMaterialReceivingDetails"), New Object() {EventArgs.Empty})
+            t.Dispose()
+            press.Invoke(lc, New Object() {New Message, Keys.Control Or Keys.A})
+            Assert.Equal(1, db.Query("HomeCo", "SELECT iLCMasterId FROM tblLCMaster WHERE LCName = 'Import LC 8' AND VesselName = 'MV Star' AND GoodReceivedQty = 120 AND MaintainMaterialReceivingDetails = 1").Rows.Count)
+        Finally
+            main.Hide()
+            main.Dispose()
+        End Try
+    End Sub
 End Class
