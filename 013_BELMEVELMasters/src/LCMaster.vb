@@ -212,7 +212,7 @@ Public Class LCMaster
     ''' </summary>
     Public Overrides Sub Delete()
         Me.HasPermissionToDelete()
-        MyBase.Delete()
+        ExecuteIDCommand(CommandOperation.DeleteByKey)
     End Sub
 
     Public Overrides Function IsValid() As Boolean

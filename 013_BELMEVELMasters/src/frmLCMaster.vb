@@ -83,7 +83,11 @@ Partial Public Class frmLCMaster
 
     End Sub
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
-
+        Try
+            sLCMaster.Delete()
+        Catch ex As Exception
+            ShowErrorMessage(ex.Message)
+        End Try
     End Sub
     Private Sub PrintDirect() Implements IDataEntry.PrintDirect
 

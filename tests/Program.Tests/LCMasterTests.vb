@@ -23,7 +23,7 @@ Public Class LCMasterTests
     End Function
 
     <Fact>
-    Public Sub LCMasterSavesANewLCRow()
+    Public Sub LCMasterSavesANewLCRowAndDeleteRemovesIt()
         Dim main As MDIMain = MDIMain.DefInstance
         Try
             Dim lc As Form = OpenLCMaster(main)
@@ -34,6 +34,16 @@ Public Class LCMasterTests
             CType(Field(lc, "chkCostingDetails"), CheckBox).Checked = True
             press.Invoke(lc, New Object() {New Message, Keys.Control Or Keys.A})
             Assert.Equal(1, db.Query("HomeCo", "SELECT iLCMasterId FROM tblLCMaster WHERE LCName = 'Import LC 7' AND MaintainCostingDetails = 1 AND MaintainIndentInformation = 0").Rows.Count)
+
+            Dim t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   Dim box As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
+                                   If box IsNot Nothing Then box.DialogResult = DialogResult.Yes
+                               End Sub
+            t.Start()
+            press.Invoke(lc, New Object() {New Message, Keys.Alt Or Keys.D})
+            t.Dispose()
+            Assert.Equal(0, db.Query("HomeCo", "SELECT iLCMasterId FROM tblLCMaster WHERE LCName = 'Import LC 7'").Rows.Count)
         Finally
             main.Hide()
             main.Dispose()
