@@ -22,12 +22,18 @@ Public Class frmEditMasters
 
     End Enum
 
-    Private Sub frmEditMasters_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private ReadOnly editors As New Dictionary(Of String, IEditMasters)
 
+    Private Sub frmEditMasters_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        For Each m As IEditMasters In New IEditMasters() {New EditLedger, New EditGroups, New EditBrand, New EditManufacturer, New EditGodowns, New EditCostCategory, New EditCostCentre, New EditCurrency, New EditItemAttribute}
+            editors(m.UniqueIdentifier()) = m
+            cmbMasters.Items.Add(m.UniqueIdentifier())
+        Next
+        AddHandler cmbMasters.SelectedIndexChanged, AddressOf cmbMasters_SelectedIndexChanged
     End Sub
 
     Private Sub barSave_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barSave.ItemClick
-
+        If eMstr IsNot Nothing Then eMstr.Save()
     End Sub
 
     Private Sub barDelete_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barDelete.ItemClick
@@ -36,15 +42,16 @@ Public Class frmEditMasters
     End Sub
 
     Private Sub barClose_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barClose.ItemClick
-
+        Close()
     End Sub
 
     ''' <summary>
     ''' There is no Handles clause, so this runs only if attached with AddHandler.
     ''' </summary>
     Private Sub cmbMasters_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
-
+        eMstr = editors(cmbMasters.Text)
+        lblTitle.Text = "Edit Masters: " & cmbMasters.Text
+        UpdateDataSource()
     End Sub
 
     ''' <summary>
@@ -72,8 +79,9 @@ Public Class frmEditMasters
     End Sub
 
     Private Sub UpdateDataSource()
-
-
+        grd.DataSource = eMstr.GetData()
+        GridView1.OptionsBehavior.Editable = True
+        eMstr.LayoutData(GridView1)
     End Sub
 #Region "Interface Implementation"
     Public Function GetWindowID() As String Implements IWindowID.GetWindowID

@@ -244,13 +244,12 @@ Partial Class frmSequence
         Me.TableLayoutPanel1.Controls.Add(Me.cboSequence, 1, 11)
         Me.TableLayoutPanel1.Controls.Add(Me.lblNextRunSequence, 0, 12)
         Me.TableLayoutPanel1.Controls.Add(Me.cboNextRunSequence, 1, 12)
-        Me.TableLayoutPanel1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TableLayoutPanel1.AutoSize = True
         Me.TableLayoutPanel1.Name = "TableLayoutPanel1"
         '
         'Panel2
         '
         Me.Panel2.Controls.Add(Me.TableLayoutPanel1)
-        Me.Panel2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Panel2.Name = "Panel2"
         '
         'frmSequence

@@ -1048,3 +1048,7 @@ ALTER TABLE tblStockItem ADD Description nvarchar(255) NULL
 GO
 ALTER TABLE tblStockItem ADD Remarks nvarchar(255) NULL
 GO
+
+-- Set s6mfg (013 M14/M15/M17-M21): warranty periods (013 Warranty, frmMachineDefinition's warranty list).
+CREATE TABLE tblWarranty (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, Description nvarchar(255) NULL, Period int NULL, PeriodType int NULL)
+GO
