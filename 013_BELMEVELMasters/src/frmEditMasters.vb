@@ -33,7 +33,10 @@ Public Class frmEditMasters
     End Sub
 
     Private Sub barSave_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barSave.ItemClick
-        If eMstr IsNot Nothing Then eMstr.Save()
+        If eMstr Is Nothing Then Return
+        grd.EndEdit()
+        grd.BindingContext(grd.DataSource).EndCurrentEdit()
+        eMstr.Save()
     End Sub
 
     Private Sub barDelete_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barDelete.ItemClick

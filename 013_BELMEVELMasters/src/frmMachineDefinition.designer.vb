@@ -176,7 +176,7 @@ Partial Class frmMachineDefinition
 		Me.Panel2.BackColor = System.Drawing.Color.Transparent
 		Me.Panel2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
 		Me.Panel2.Controls.AddRange(New System.Windows.Forms.Control() {Me.lblVendor, Me.cboVendor, Me.lblWarranty, Me.cboWarranty, Me.lblLocation, Me.cboLocation, Me.lblInstallationDate, Me.lblSerialNumber, Me.lblModelYear, Me.dtInstallationDate, Me.txtSerialNumber, Me.txtModelYear})
-		Me.Panel2.Location = New System.Drawing.Point(3, 3)
+		Me.Panel2.Location = New System.Drawing.Point(3, 30)
 		Me.Panel2.Name = "Panel2"
 		Me.Panel2.Size = New System.Drawing.Size(792, 168)
 		Me.Panel2.TabIndex = 6
@@ -357,7 +357,7 @@ Partial Class frmMachineDefinition
 		'
 		'lblsubTitlleMaintenance
 		'
-		Me.lblsubTitlleMaintenance.Location = New System.Drawing.Point(3, 4)
+		Me.lblsubTitlleMaintenance.Location = New System.Drawing.Point(3, 202)
 		Me.lblsubTitlleMaintenance.Name = "lblsubTitlleMaintenance"
 		Me.lblsubTitlleMaintenance.Size = New System.Drawing.Size(797, 20)
 		Me.lblsubTitlleMaintenance.TabIndex = 914
@@ -781,8 +781,7 @@ Partial Class frmMachineDefinition
 		Me.TableLayoutPanel1.Controls.Add(Me.txtMaintenanceFixedOverheadValue, 1, 9)
 		Me.TableLayoutPanel1.Controls.Add(Me.dtMaintenanceOperatingCostEffectiveDate, 1, 5)
 		Me.TableLayoutPanel1.Controls.Add(Me.txtMaintenanceProcedure, 1, 0)
-		Me.TableLayoutPanel1.Dock = System.Windows.Forms.DockStyle.Top
-		Me.TableLayoutPanel1.Location = New System.Drawing.Point(3, 24)
+		Me.TableLayoutPanel1.Location = New System.Drawing.Point(3, 224)
 		Me.TableLayoutPanel1.Name = "TableLayoutPanel1"
 		Me.TableLayoutPanel1.RowCount = 25
 		Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 15.0!))

@@ -1,0 +1,106 @@
+Imports System.Reflection
+Imports BELMEVEL
+Imports BELMEVEL.UI
+
+''' <summary>More master screens and tools (013 M14, M15, M17) on the company database HomeCo.</summary>
+<Collection("Company")>
+Public Class MasterToolsMoreTests
+    Private ReadOnly db As CompanyDatabaseFixture
+
+    Public Sub New(ByVal fixture As CompanyDatabaseFixture)
+        db = fixture
+    End Sub
+
+    Private Shared Function Field(ByVal f As Form, ByVal name As String) As Object
+        Dim t As Type = f.GetType()
+        Do
+            Dim p As PropertyInfo = t.GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly)
+            If p IsNot Nothing Then Return p.GetValue(f)
+            Dim fi As FieldInfo = t.GetField(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly)
+            If fi IsNot Nothing Then Return fi.GetValue(f)
+            t = t.BaseType
+        Loop While t IsNot Nothing
+        Return Nothing
+    End Function
+
+    ''' <summary>Opens the master screen of sWID in the main window, runs drive on it and closes the main window.</summary>
+    Private Shared Sub OnScreen(ByVal sWID As String, ByVal drive As Action(Of Form))
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            main.Show()
+            Application.DoEvents()
+            Call New BELMEVEL.Masters.MasterFactory().Show(sWID)
+            Application.DoEvents()
+            drive(main.ActiveMdiChild)
+        Finally
+            main.Hide()
+            main.Dispose()
+        End Try
+    End Sub
+
+    Private Shared Sub Press(ByVal f As Form, ByVal keys As Keys)
+        f.GetType().GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {New Message, keys})
+    End Sub
+
+    <Fact>
+    Public Sub MachineScreenLoadsAndLabelsItsFields()
+        OnScreen(WID.Masters.ManufacturingProcess.MachineDefinition,
+                 Sub(f)
+                     Assert.Equal("frmMachineDefinition", f.GetType().Name)
+                     Assert.NotNull(CType(Field(f, "cboWarranty"), ComboBox).DataSource)
+                     Assert.Equal("Warranty", CType(Field(f, "lblWarranty"), Label).Text.Trim())
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WorkCentreScreenLabelsItsFields()
+        OnScreen(WID.Masters.ManufacturingProcess.WorkCenter,
+                 Sub(f) Assert.Equal("Effective Capacity", CType(Field(f, "lblEffectiveCapacity"), Label).Text))
+    End Sub
+
+    <Fact>
+    Public Sub SequenceScreenSavesANewSequence()
+        OnScreen(WID.Masters.ManufacturingProcess.Sequence,
+                 Sub(f)
+                     Press(f, Keys.Alt Or Keys.C)
+                     CType(Field(f, "txtSequenceNumber"), Control).Text = "SEQ-10"
+                     CType(Field(f, "txtDescription"), Control).Text = "Cutting"
+                     Press(f, Keys.Control Or Keys.A)
+                 End Sub)
+        Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM [Sequence] WHERE SequenceNumber = 'SEQ-10' AND Description = 'Cutting'").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ProjectScreenSavesANewProject()
+        OnScreen(WID.Masters.Accounts.Project,
+                 Sub(f)
+                     Press(f, Keys.Alt Or Keys.C)
+                     CType(Field(f, "txtName"), Control).Text = "Bridge Works"
+                     CType(Field(f, "txtDescription"), Control).Text = "River bridge"
+                     Press(f, Keys.Control Or Keys.A)
+                 End Sub)
+        Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM Project WHERE Name = 'Bridge Works'").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub EditMastersSavesALedgerNameEditedInTheGrid()
+        db.Execute("HomeCo", "INSERT INTO tblAccount (Name) VALUES ('Old Traders')")
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            main.Show()
+            Dim f As New BELMEVEL.Masters.frmEditMasters With {.MdiParent = main}
+            f.Show()
+            Application.DoEvents()
+            Dim masters As ComboBox = CType(Field(f, "cmbMasters"), ComboBox)
+            masters.SelectedItem = "LedgerMaster"
+            Dim grid As DataGridView = CType(Field(f, "grd"), DataGridView)
+            Dim row As DataGridViewRow = grid.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("Name").Value) = "Old Traders")
+            row.Cells("Name").Value = "New Traders"
+            CType(Field(f, "barSave"), DevExpress.XtraBars.BarItem).PerformClick()
+        Finally
+            main.Hide()
+            main.Dispose()
+        End Try
+        Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM tblAccount WHERE Name = 'New Traders'").Rows.Count)
+    End Sub
+End Class
