@@ -20,6 +20,9 @@ Partial Public Class frmProjects
     Private Sub frmProjects_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
     End Sub
     Private Sub frmProject_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        FillParentProjects()
+        FillStatus()
+        prj = DAL.primeData.CreateProject
     End Sub
 
     Private Sub frmProject_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
