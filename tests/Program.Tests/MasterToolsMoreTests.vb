@@ -103,4 +103,15 @@ Public Class MasterToolsMoreTests
         End Try
         Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM tblAccount WHERE Name = 'New Traders'").Rows.Count)
     End Sub
+
+    <Fact>
+    Public Sub MastersExportedToXmlImportBackIntoTheCompany()
+        db.Execute("HomeCo", "INSERT INTO tblBrand (Name) VALUES ('Acme Brand')")
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "masters-" & Guid.NewGuid().ToString("N") & ".xml")
+        Call New BELMEVEL.Masters.MasterXML().Export(BELMEVEL.Masters.eMaster.AllMasters, file)
+        Assert.Contains("Acme Brand", IO.File.ReadAllText(file))
+        db.Execute("HomeCo", "DELETE FROM tblBrand WHERE Name = 'Acme Brand'")
+        Assert.True(New BELMEVEL.Masters.MasterXML().ImportAllMasters("HomeCo", IO.File.ReadAllText(file)))
+        Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM tblBrand WHERE Name = 'Acme Brand'").Rows.Count)
+    End Sub
 End Class

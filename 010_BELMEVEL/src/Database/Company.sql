@@ -1052,3 +1052,14 @@ GO
 -- Set s6mfg (013 M14/M15/M17-M21): warranty periods (013 Warranty, frmMachineDefinition's warranty list).
 CREATE TABLE tblWarranty (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, Description nvarchar(255) NULL, Period int NULL, PeriodType int NULL)
 GO
+-- Masters the XML export of all masters reads (013 MasterXML through eHierarchy) that no screen keeps elsewhere yet.
+CREATE TABLE tblTender (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, RemoteID nvarchar(50) NULL)
+GO
+CREATE TABLE tblCostCentreClass (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, RemoteID nvarchar(50) NULL)
+GO
+CREATE TABLE tblPriceLevel (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, RemoteID nvarchar(50) NULL)
+GO
+CREATE TABLE tblStockCategory (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, RemoteID nvarchar(50) NULL)
+GO
+CREATE TABLE tblStockGroup (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, RemoteID nvarchar(50) NULL)
+GO

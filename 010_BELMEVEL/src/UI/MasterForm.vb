@@ -29,6 +29,8 @@ Namespace UI
             Next
             lvMasters.Items.Add(New ListViewItem("Others: Import") With {.Tag = WID.Others.Import})
             lvMasters.Items.Add(New ListViewItem("Others: Export") With {.Tag = WID.Others.Export})
+            lvMasters.Items.Add(New ListViewItem("Others: Export all masters to XML") With {.Tag = "XMLExport"})
+            lvMasters.Items.Add(New ListViewItem("Others: Import masters from XML") With {.Tag = "XMLImport"})
             For Each t As Type In New Type() {GetType(BELMEVEL.Masters.frmEditMasters), GetType(BELMEVEL.Masters.FrmAutoLedger), GetType(BELMEVEL.Masters.FrmAutoUnitOfMeasurement)}
                 lvMasters.Items.Add(New ListViewItem(t.Name) With {.Tag = t})
             Next
@@ -42,6 +44,15 @@ Namespace UI
                 Dim f As Form = CType(Activator.CreateInstance(t), Form)
                 f.MdiParent = MdiParent
                 f.Show()
+                Exit Sub
+            End If
+            If TypeOf lvMasters.SelectedItems(0).Tag Is String AndAlso CStr(lvMasters.SelectedItems(0).Tag).StartsWith("XML") Then
+                Dim export As Boolean = CStr(lvMasters.SelectedItems(0).Tag) = "XMLExport"
+                Using d As FileDialog = If(export, CType(New SaveFileDialog, FileDialog), New OpenFileDialog)
+                    d.Filter = "XML Files (*.xml)|*.xml"
+                    If d.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+                    If export Then Call New BELMEVEL.Masters.MasterXML().Export(BELMEVEL.Masters.eMaster.AllMasters, d.FileName) Else Call New BELMEVEL.Masters.MasterXML().ImportAllMasters(GetDatabase(), IO.File.ReadAllText(d.FileName))
+                End Using
                 Exit Sub
             End If
             Call New BELMEVEL.Masters.MasterFactory().Show(CStr(lvMasters.SelectedItems(0).Tag))
