@@ -419,9 +419,7 @@ Public Class UDFHelper
 
     Private Function getFieldDefinitionString() As String
 
-        ' The type part is the enum member name followed by the size in brackets. A text field
-        ' of size 40 named CREDIT_LIMIT gives "[CREDIT_LIMIT] adBSTR(40)".
-        Return QuoteIdentifier(mUDF.FieldName) & " " & mUDF.FieldDataType.ToString & "(" & mUDF.FieldSize & ")"
+        Return QuoteIdentifier(mUDF.FieldName) & " " & UDF.getFieldDataTypeString(mUDF.FieldDataType)
 
     End Function
 

@@ -51,6 +51,8 @@ Partial Class MasterBaseNew
         Me.TableLayoutPanel = New System.Windows.Forms.TableLayoutPanel
         Me.bsiSave = New DevExpress.XtraBars.BarSubItem
         Me.MasterToolbar = New System.Windows.Forms.ToolStrip
+        Me.cmdCreateUDFField = New Landevel.UI.XpButton With {.Name = "cmdCreateUDFField", .Text = "Create UDF Field", .Dock = System.Windows.Forms.DockStyle.Bottom}
+        Me.cmdEnterUDFData = New Landevel.UI.XpButton With {.Name = "cmdEnterUDFData", .Text = "Enter UDF Data", .Dock = System.Windows.Forms.DockStyle.Bottom}
         Me.pnlMasterName.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -80,6 +82,8 @@ Partial Class MasterBaseNew
         '
         Me.Controls.Add(Me.pnlOuterSub)
         Me.Controls.Add(Me.pnlMasterName)
+        Me.Controls.Add(Me.cmdCreateUDFField)
+        Me.Controls.Add(Me.cmdEnterUDFData)
         Me.pnlOuterSub.SendToBack()
         Me.pnlMasterName.ResumeLayout(False)
         Me.ResumeLayout(False)

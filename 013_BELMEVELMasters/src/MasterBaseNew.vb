@@ -801,11 +801,11 @@ Public Class MasterBaseNew
     End Sub
     'Themes End
 
-    Private Sub cmdEnterUDFData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+    Private Sub cmdEnterUDFData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEnterUDFData.Click
+        UDFEntry()
     End Sub
-    Private Sub cmdCreateUDFField_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+    Private Sub cmdCreateUDFField_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCreateUDFField.Click
+        UDFCreation()
     End Sub
 End Class
 End Namespace

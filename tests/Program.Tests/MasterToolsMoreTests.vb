@@ -114,4 +114,37 @@ Public Class MasterToolsMoreTests
         Assert.True(New BELMEVEL.Masters.MasterXML().ImportAllMasters("HomeCo", IO.File.ReadAllText(file)))
         Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM tblBrand WHERE Name = 'Acme Brand'").Rows.Count)
     End Sub
+
+    ''' <summary>Runs action, typing each of answers into the input boxes it opens (OK).</summary>
+    Private Shared Sub Answering(ByVal answers As Queue(Of String), ByVal action As Action)
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim box As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
+                               If box Is Nothing OrElse answers.Count = 0 Then Return
+                               Dim edit As TextBox = box.Controls.OfType(Of TextBox)().Single()
+                               edit.Text = answers.Dequeue()
+                               CType(box.AcceptButton, Button).PerformClick()
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ProjectScreenCreatesAUserDefinedFieldAndStoresItsValue()
+        OnScreen(WID.Masters.Accounts.Project,
+                 Sub(f)
+                     Press(f, Keys.Alt Or Keys.C)
+                     CType(Field(f, "txtName"), Control).Text = "Dam Works"
+                     Press(f, Keys.Control Or Keys.A)
+                     Answering(New Queue(Of String)({"Site Engineer"}), Sub() CType(Field(f, "cmdCreateUDFField"), Button).PerformClick())
+                     Answering(New Queue(Of String)({"R. Iyer"}), Sub() CType(Field(f, "cmdEnterUDFData"), Button).PerformClick())
+                 End Sub)
+        Assert.Equal(1, db.Query("HomeCo", "SELECT MT_PRIMARYID FROM S_MST_UDF WHERE MT_TABLE = 'Project' AND MT_FIELD = 'SITE_ENGINEER'").Rows.Count)
+        Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM Project WHERE Name = 'Dam Works' AND SITE_ENGINEER = 'R. Iyer'").Rows.Count)
+    End Sub
 End Class
