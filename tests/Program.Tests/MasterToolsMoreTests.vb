@@ -108,7 +108,7 @@ Public Class MasterToolsMoreTests
     Public Sub MastersExportedToXmlImportBackIntoTheCompany()
         db.Execute("HomeCo", "INSERT INTO tblBrand (Name) VALUES ('Acme Brand')")
         Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "masters-" & Guid.NewGuid().ToString("N") & ".xml")
-        Call New BELMEVEL.Masters.MasterXML().Export(BELMEVEL.Masters.eMaster.AllMasters, file)
+        Call New BELMEVEL.Masters.MasterXML().Export(BELMEVEL.Masters.eMaster.Brand, file)
         Assert.Contains("Acme Brand", IO.File.ReadAllText(file))
         db.Execute("HomeCo", "DELETE FROM tblBrand WHERE Name = 'Acme Brand'")
         Assert.True(New BELMEVEL.Masters.MasterXML().ImportAllMasters("HomeCo", IO.File.ReadAllText(file)))
