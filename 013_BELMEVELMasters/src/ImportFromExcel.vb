@@ -259,9 +259,9 @@ Public Class ImportFromExcel
         'assume that import is yet not completed
         Dim blnImported As Boolean = False
         'accessing the value from last row value of excel and updating its value to iLast variable
-        Dim iLast As Integer = CInt(sheet.Rows(2).Range(1, 1).ExtendedValue)
+        Dim iLast As Integer = sheet.Rows.Length - 1
         'start the loop to repeatedly execute for add to database for each rowvalue till the last value
-        While Not sheet.Rows(RowCounter - 1).Range(1, 1).ExtendedValue Is Nothing
+        While RowCounter <= sheet.Rows.Length AndAlso Not sheet.Rows(RowCounter - 1).Range(1, 1).ExtendedValue Is Nothing
             'raise manully an event to update progress bar
             RaiseEvent UpdateProgress(CInt(100 / iLast))
 

@@ -115,12 +115,13 @@ Public Class MasterToolsMoreTests
         Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM tblBrand WHERE Name = 'Acme Brand'").Rows.Count)
     End Sub
 
-    ''' <summary>Runs action, typing each of answers into the input boxes it opens (OK).</summary>
+    ''' <summary>Runs action, typing each of answers into the input boxes it opens (OK), and closing the message boxes that follow.</summary>
     Private Shared Sub Answering(ByVal answers As Queue(Of String), ByVal action As Action)
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
                                Dim box As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
-                               If box Is Nothing OrElse answers.Count = 0 Then Return
+                               If box Is Nothing Then Return
+                               If answers.Count = 0 Then box.Close() : Return
                                Dim edit As TextBox = box.Controls.OfType(Of TextBox)().Single()
                                edit.Text = answers.Dequeue()
                                CType(box.AcceptButton, Button).PerformClick()
@@ -146,5 +147,24 @@ Public Class MasterToolsMoreTests
                  End Sub)
         Assert.Equal(1, db.Query("HomeCo", "SELECT MT_PRIMARYID FROM S_MST_UDF WHERE MT_TABLE = 'Project' AND MT_FIELD = 'SITE_ENGINEER'").Rows.Count)
         Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM Project WHERE Name = 'Dam Works' AND SITE_ENGINEER = 'R. Iyer'").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub LedgerListExportedToExcelImportsBackAsLedgers()
+        db.Execute("HomeCo", "INSERT INTO S_MST_LEDGER (Lm_Name) VALUES ('Kiran Traders')")
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "ledgers-" & Guid.NewGuid().ToString("N") & ".xls")
+        Call New BELMEVEL.Masters.ExportToExcel().CreateLedgerTemplate(file)
+        ' The user fills in the group column of the exported list.
+        Dim book As Syncfusion.XlsIO.IWorkbook = New Syncfusion.XlsIO.ExcelEngine().Excel.Workbooks.Open(file)
+        Dim row As Integer = Enumerable.Range(2, book.Worksheets(0).Rows.Length - 1).Single(Function(r) book.Worksheets(0).Range.Range(r, 1).Text = "Kiran Traders")
+        book.Worksheets(0).Range.Range(row, 2).Text = "Sundry Debtors"
+        book.SaveAs(file)
+        OnScreen(WID.Others.Import,
+                 Sub(f)
+                     CType(Field(f, "cmbEntity"), ComboBox).SelectedItem = "Ledger Master"
+                     CType(Field(f, "txtPath"), Control).Text = file
+                     Answering(New Queue(Of String)(), Sub() CType(Field(f, "btnImport"), Button).PerformClick())
+                 End Sub)
+        Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM LEDGER WHERE LedgerName = 'Kiran Traders' AND GroupName = 'Sundry Debtors'").Rows.Count)
     End Sub
 End Class

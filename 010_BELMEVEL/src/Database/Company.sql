@@ -1063,3 +1063,46 @@ CREATE TABLE tblStockCategory (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name n
 GO
 CREATE TABLE tblStockGroup (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, RemoteID nvarchar(50) NULL)
 GO
+-- The ledger rows and groups the Excel ledger import writes (013 ImportFromExcel.ImportLedger).
+ALTER TABLE LEDGER ADD LedgerName nvarchar(255) NULL
+GO
+ALTER TABLE LEDGER ADD GroupName nvarchar(255) NULL
+GO
+ALTER TABLE LEDGER ADD CreditAccCode nvarchar(100) NULL
+GO
+ALTER TABLE LEDGER ADD CreditAccholder nvarchar(255) NULL
+GO
+ALTER TABLE LEDGER ADD CreditAccName nvarchar(255) NULL
+GO
+ALTER TABLE LEDGER ADD IFSCode nvarchar(50) NULL
+GO
+ALTER TABLE LEDGER ADD Narration nvarchar(255) NULL
+GO
+ALTER TABLE LEDGER ADD VchType int NULL
+GO
+ALTER TABLE LEDGER ADD BalanceType int NULL
+GO
+ALTER TABLE LEDGER ADD OpeningBalance decimal(18,4) NULL
+GO
+ALTER TABLE LEDGER ADD MajorOBEDate datetime NULL
+GO
+ALTER TABLE LEDGER ADD Active bit NULL
+GO
+ALTER TABLE LEDGER ADD AddlDetails nvarchar(255) NULL
+GO
+ALTER TABLE LEDGER ADD CodeNo int NULL
+GO
+ALTER TABLE LEDGER ADD Tax_ID nvarchar(50) NULL
+GO
+ALTER TABLE LEDGER ADD CreatedOn datetime NULL
+GO
+ALTER TABLE LEDGER ADD CreatedBy nvarchar(255) NULL
+GO
+ALTER TABLE LEDGER ADD ModifiedOn datetime NULL
+GO
+ALTER TABLE LEDGER ADD ModifiedBy nvarchar(255) NULL
+GO
+ALTER TABLE [Group] ADD GroupName nvarchar(255) NULL
+GO
+ALTER TABLE [Group] ADD Active bit NULL
+GO
