@@ -59,6 +59,18 @@ Public Class MasterToolsMoreTests
     End Sub
 
     <Fact>
+    Public Sub WorkCentreScreenSavesANewWorkCentre()
+        OnScreen(WID.Masters.ManufacturingProcess.WorkCenter,
+                 Sub(f)
+                     Press(f, Keys.Alt Or Keys.C)
+                     CType(Field(f, "txtWorkCenter"), Control).Text = "Press Shop"
+                     f.ValidateChildren()
+                     Press(f, Keys.Control Or Keys.A)
+                 End Sub)
+        Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM WorkCenter WHERE Name = 'Press Shop'").Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub SequenceScreenSavesANewSequence()
         OnScreen(WID.Masters.ManufacturingProcess.Sequence,
                  Sub(f)
