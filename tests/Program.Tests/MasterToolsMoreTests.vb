@@ -179,4 +179,17 @@ Public Class MasterToolsMoreTests
                  End Sub)
         Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM LEDGER WHERE LedgerName = 'Kiran Traders' AND GroupName = 'Sundry Debtors'").Rows.Count)
     End Sub
+
+    <Fact>
+    Public Sub AutoCreateScreensShowTheirGroupTreeAndGenerateButton()
+        For Each screen As Form In New Form() {New BELMEVEL.Masters.FrmAutoLedger, New BELMEVEL.Masters.FrmAutoUnitOfMeasurement}
+            Using screen
+                screen.Show()
+                Application.DoEvents()
+                Assert.True(CType(Field(screen, "tlAccounts"), Control).Visible)
+                Assert.Equal("Generate", CType(Field(screen, "cmdGenerate"), Control).Text)
+                Assert.StartsWith("Auto Create", CType(Field(screen, "lblTitle"), Label).Text)
+            End Using
+        Next
+    End Sub
 End Class
