@@ -26,7 +26,8 @@ Partial Public Class frmProjectStatus
     End Sub
 
     Private Sub frmProjectStatus_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-
+        ' The statuses are edited in the grid: it is bound to their table, which InternalSave saves.
+        GridControl1.Connect(DAL.primeData.GetAllProjectStatusDS().Tables("ProjectStatus"), "ID")
     End Sub
 
 
@@ -64,7 +65,7 @@ Partial Public Class frmProjectStatus
             If GridControl1.dtTable Is Nothing Then Return True
             ' Grid edits are pushed to the table before HasChanges is checked.
             GridControl1.UpdateData()
-            If GridControl1.dtTable.HasChanges = False Then
+            If GridControl1.dtTable.GetChanges() Is Nothing Then
                 Return True
             Else
                 ' The whole table is passed in one call, only when it has changes.

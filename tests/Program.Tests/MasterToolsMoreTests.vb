@@ -95,6 +95,18 @@ Public Class MasterToolsMoreTests
     End Sub
 
     <Fact>
+    Public Sub ProjectStatusScreenSavesAStatusAddedInItsGrid()
+        OnScreen(WID.Masters.Accounts.ProjectStatus,
+                 Sub(f)
+                     Dim grid As GridExtensions.DataEntryGrid = CType(Field(f, "GridControl1"), GridExtensions.DataEntryGrid)
+                     grid.AddNewRow()
+                     grid(grid.RowCount, 1).CellValue = "On Hold"
+                     Press(f, Keys.Control Or Keys.A)
+                 End Sub)
+        Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM ProjectStatus WHERE Status = 'On Hold'").Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub EditMastersSavesALedgerNameEditedInTheGrid()
         db.Execute("HomeCo", "INSERT INTO tblAccount (Name) VALUES ('Old Traders')")
         Dim main As MDIMain = MDIMain.DefInstance
