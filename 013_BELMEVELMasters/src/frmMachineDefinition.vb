@@ -497,6 +497,10 @@ Public Class frmMachineDefinition
             identityColumnName = "MACHINE_DEFINITION_ID"
 
         End With
+        ' The master message becomes the machine's row: its table, its attributes the columns.
+        Dim msg As XElement = XElement.Parse(genericMST)
+        CompanyConnect.insert(msg.@TABLE, msg.Attributes().Where(Function(a) a.Name.LocalName <> "TABLE").ToDictionary(Function(a) a.Name.LocalName, Function(a) a.Value))
+        Return True
     End Function
 
     Public Function Save() As Boolean Implements IDataEntry.Save

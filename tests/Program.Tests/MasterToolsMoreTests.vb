@@ -53,6 +53,18 @@ Public Class MasterToolsMoreTests
     End Sub
 
     <Fact>
+    Public Sub MachineScreenSavesANewMachine()
+        OnScreen(WID.Masters.ManufacturingProcess.MachineDefinition,
+                 Sub(f)
+                     Press(f, Keys.Alt Or Keys.C)
+                     CType(Field(f, "txtMachineDefinition"), Control).Text = "Lathe 1"
+                     CType(Field(f, "txtSerialNumber"), Control).Text = "LT-0042"
+                     Press(f, Keys.Control Or Keys.A)
+                 End Sub)
+        Assert.Equal(1, db.Query("HomeCo", "SELECT MACHINE_DEFINITION_ID FROM MACHINE_DEFINITION WHERE MACHINE_DEFINITION = 'Lathe 1' AND SERIAL_NUMBER = 'LT-0042'").Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub WorkCentreScreenLabelsItsFields()
         OnScreen(WID.Masters.ManufacturingProcess.WorkCenter,
                  Sub(f) Assert.Equal("Effective Capacity", CType(Field(f, "lblEffectiveCapacity"), Label).Text))
