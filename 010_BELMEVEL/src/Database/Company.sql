@@ -1090,3 +1090,90 @@ ALTER TABLE tblLCMaster ADD CommercialInvNo nvarchar(100) NULL
 GO
 ALTER TABLE tblLCMaster ADD CurrencyName nvarchar(100) NULL
 GO
+
+-- Set s6mfg (013 M14/M15/M17-M21): warranty periods (013 Warranty, frmMachineDefinition's warranty list).
+CREATE TABLE tblWarranty (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, Description nvarchar(255) NULL, Period int NULL, PeriodType int NULL)
+GO
+-- Masters the XML export of all masters reads (013 MasterXML through eHierarchy) that no screen keeps elsewhere yet.
+CREATE TABLE tblTender (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, RemoteID nvarchar(50) NULL)
+GO
+CREATE TABLE tblCostCentreClass (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, RemoteID nvarchar(50) NULL)
+GO
+CREATE TABLE tblPriceLevel (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, RemoteID nvarchar(50) NULL)
+GO
+CREATE TABLE tblStockCategory (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, RemoteID nvarchar(50) NULL)
+GO
+CREATE TABLE tblStockGroup (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, RemoteID nvarchar(50) NULL)
+GO
+-- The ledger rows and groups the Excel ledger import writes (013 ImportFromExcel.ImportLedger).
+ALTER TABLE LEDGER ADD LedgerName nvarchar(255) NULL
+GO
+ALTER TABLE LEDGER ADD GroupName nvarchar(255) NULL
+GO
+ALTER TABLE LEDGER ADD CreditAccCode nvarchar(100) NULL
+GO
+ALTER TABLE LEDGER ADD CreditAccholder nvarchar(255) NULL
+GO
+ALTER TABLE LEDGER ADD CreditAccName nvarchar(255) NULL
+GO
+ALTER TABLE LEDGER ADD IFSCode nvarchar(50) NULL
+GO
+ALTER TABLE LEDGER ADD Narration nvarchar(255) NULL
+GO
+ALTER TABLE LEDGER ADD VchType int NULL
+GO
+ALTER TABLE LEDGER ADD BalanceType int NULL
+GO
+ALTER TABLE LEDGER ADD OpeningBalance decimal(18,4) NULL
+GO
+ALTER TABLE LEDGER ADD MajorOBEDate datetime NULL
+GO
+ALTER TABLE LEDGER ADD Active bit NULL
+GO
+ALTER TABLE LEDGER ADD AddlDetails nvarchar(255) NULL
+GO
+ALTER TABLE LEDGER ADD CodeNo int NULL
+GO
+ALTER TABLE LEDGER ADD Tax_ID nvarchar(50) NULL
+GO
+ALTER TABLE LEDGER ADD CreatedOn datetime NULL
+GO
+ALTER TABLE LEDGER ADD CreatedBy nvarchar(255) NULL
+GO
+ALTER TABLE LEDGER ADD ModifiedOn datetime NULL
+GO
+ALTER TABLE LEDGER ADD ModifiedBy nvarchar(255) NULL
+GO
+ALTER TABLE [Group] ADD GroupName nvarchar(255) NULL
+GO
+ALTER TABLE [Group] ADD Active bit NULL
+GO
+-- Machines defined on the machine screen (013 frmMachineDefinition: the row its GENERIC_MASTER message describes).
+CREATE TABLE MACHINE_DEFINITION (
+    MACHINE_DEFINITION_ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    MACHINE_DEFINITION nvarchar(255) NULL,
+    MACHINE_CATEGORY_ID int NULL,
+    LOCATION_ID int NULL,
+    VENDOR_ID int NULL,
+    WARRANTY_PERIOD_ID int NULL,
+    INSTALLATION_DATE nvarchar(255) NULL,
+    SERIAL_NUMBER nvarchar(255) NULL,
+    MODEL_YEAR nvarchar(255) NULL,
+    MAINTENANCE_PROCEDURE nvarchar(255) NULL,
+    MAINTENANCE_OP_COST nvarchar(255) NULL,
+    MAINTENANCE_OP_COST_PER nvarchar(255) NULL,
+    MAINTENANCE_OP_COST_EFFECTIVE_DATE nvarchar(255) NULL,
+    MAINTENANCE_PIECE_COST nvarchar(255) NULL,
+    MAINTENANCE_PIECE_COST_EFFECTIVE_DATE nvarchar(255) NULL,
+    MAINTENANCE_FIXED_OH_VALUE nvarchar(255) NULL,
+    MAINTENANCE_FIXED_OH_PER nvarchar(255) NULL,
+    MAINTENANCE_FIXED_OH_EFFECTIVE_DATE nvarchar(255) NULL,
+    MAINTENANCE_VARIABLE_OH_VALUE nvarchar(255) NULL,
+    MAINTENANCE_VARIABLE_OH_PER nvarchar(255) NULL,
+    MAINTENANCE_VARIABLE_OH_EFFECTIVE_DATE nvarchar(255) NULL,
+    MAINTENANCE_FIXED_OH_AMOUNT bit NULL,
+    MAINTENANCE_FIXED_OH_PERCENTAGE bit NULL,
+    MAINTENANCE_VARIABLE_OH_AMOUNT bit NULL,
+    MAINTENANCE_VARIABLE_OH_PERCENTAGE bit NULL
+)
+GO

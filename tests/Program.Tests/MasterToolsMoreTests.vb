@@ -1,0 +1,219 @@
+Imports System.Reflection
+Imports BELMEVEL
+Imports BELMEVEL.UI
+
+''' <summary>More master screens and tools (013 M14, M15, M17) on the company database HomeCo.</summary>
+<Collection("Company")>
+Public Class MasterToolsMoreTests
+    Private ReadOnly db As CompanyDatabaseFixture
+
+    Public Sub New(ByVal fixture As CompanyDatabaseFixture)
+        db = fixture
+    End Sub
+
+    Private Shared Function Field(ByVal f As Form, ByVal name As String) As Object
+        Dim t As Type = f.GetType()
+        Do
+            Dim p As PropertyInfo = t.GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly)
+            If p IsNot Nothing Then Return p.GetValue(f)
+            Dim fi As FieldInfo = t.GetField(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly)
+            If fi IsNot Nothing Then Return fi.GetValue(f)
+            t = t.BaseType
+        Loop While t IsNot Nothing
+        Return Nothing
+    End Function
+
+    ''' <summary>Opens the master screen of sWID in the main window, runs drive on it and closes the main window.</summary>
+    Private Shared Sub OnScreen(ByVal sWID As String, ByVal drive As Action(Of Form))
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            main.Show()
+            Application.DoEvents()
+            Call New BELMEVEL.Masters.MasterFactory().Show(sWID)
+            Application.DoEvents()
+            drive(main.ActiveMdiChild)
+        Finally
+            main.Hide()
+            main.Dispose()
+        End Try
+    End Sub
+
+    Private Shared Sub Press(ByVal f As Form, ByVal keys As Keys)
+        f.GetType().GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {New Message, keys})
+    End Sub
+
+    <Fact>
+    Public Sub MachineScreenLoadsAndLabelsItsFields()
+        OnScreen(WID.Masters.ManufacturingProcess.MachineDefinition,
+                 Sub(f)
+                     Assert.Equal("frmMachineDefinition", f.GetType().Name)
+                     Assert.NotNull(CType(Field(f, "cboWarranty"), ComboBox).DataSource)
+                     Assert.Equal("Warranty", CType(Field(f, "lblWarranty"), Label).Text.Trim())
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MachineScreenSavesANewMachine()
+        OnScreen(WID.Masters.ManufacturingProcess.MachineDefinition,
+                 Sub(f)
+                     Press(f, Keys.Alt Or Keys.C)
+                     CType(Field(f, "txtMachineDefinition"), Control).Text = "Lathe 1"
+                     CType(Field(f, "txtSerialNumber"), Control).Text = "LT-0042"
+                     Press(f, Keys.Control Or Keys.A)
+                 End Sub)
+        Assert.Equal(1, db.Query("HomeCo", "SELECT MACHINE_DEFINITION_ID FROM MACHINE_DEFINITION WHERE MACHINE_DEFINITION = 'Lathe 1' AND SERIAL_NUMBER = 'LT-0042'").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub WorkCentreScreenLabelsItsFields()
+        OnScreen(WID.Masters.ManufacturingProcess.WorkCenter,
+                 Sub(f) Assert.Equal("Effective Capacity", CType(Field(f, "lblEffectiveCapacity"), Label).Text))
+    End Sub
+
+    <Fact>
+    Public Sub WorkCentreScreenSavesANewWorkCentre()
+        OnScreen(WID.Masters.ManufacturingProcess.WorkCenter,
+                 Sub(f)
+                     Press(f, Keys.Alt Or Keys.C)
+                     CType(Field(f, "txtWorkCenter"), Control).Text = "Press Shop"
+                     f.ValidateChildren()
+                     Press(f, Keys.Control Or Keys.A)
+                 End Sub)
+        Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM WorkCenter WHERE Name = 'Press Shop'").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub SequenceScreenSavesANewSequence()
+        OnScreen(WID.Masters.ManufacturingProcess.Sequence,
+                 Sub(f)
+                     Press(f, Keys.Alt Or Keys.C)
+                     CType(Field(f, "txtSequenceNumber"), Control).Text = "SEQ-10"
+                     CType(Field(f, "txtDescription"), Control).Text = "Cutting"
+                     Press(f, Keys.Control Or Keys.A)
+                 End Sub)
+        Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM [Sequence] WHERE SequenceNumber = 'SEQ-10' AND Description = 'Cutting'").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ProjectScreenSavesANewProject()
+        OnScreen(WID.Masters.Accounts.Project,
+                 Sub(f)
+                     Press(f, Keys.Alt Or Keys.C)
+                     CType(Field(f, "txtName"), Control).Text = "Bridge Works"
+                     CType(Field(f, "txtDescription"), Control).Text = "River bridge"
+                     Press(f, Keys.Control Or Keys.A)
+                 End Sub)
+        Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM Project WHERE Name = 'Bridge Works'").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ProjectStatusScreenSavesAStatusAddedInItsGrid()
+        OnScreen(WID.Masters.Accounts.ProjectStatus,
+                 Sub(f)
+                     Dim grid As GridExtensions.DataEntryGrid = CType(Field(f, "GridControl1"), GridExtensions.DataEntryGrid)
+                     grid.AddNewRow()
+                     grid(grid.RowCount, 1).CellValue = "On Hold"
+                     Press(f, Keys.Control Or Keys.A)
+                 End Sub)
+        Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM ProjectStatus WHERE Status = 'On Hold'").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub EditMastersSavesALedgerNameEditedInTheGrid()
+        db.Execute("HomeCo", "INSERT INTO tblAccount (Name) VALUES ('Old Traders')")
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            main.Show()
+            Dim f As New BELMEVEL.Masters.frmEditMasters With {.MdiParent = main}
+            f.Show()
+            Application.DoEvents()
+            Dim masters As ComboBox = CType(Field(f, "cmbMasters"), ComboBox)
+            masters.SelectedItem = "LedgerMaster"
+            Dim grid As DataGridView = CType(Field(f, "grd"), DataGridView)
+            Dim row As DataGridViewRow = grid.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("Name").Value) = "Old Traders")
+            row.Cells("Name").Value = "New Traders"
+            CType(Field(f, "barSave"), DevExpress.XtraBars.BarItem).PerformClick()
+        Finally
+            main.Hide()
+            main.Dispose()
+        End Try
+        Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM tblAccount WHERE Name = 'New Traders'").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub MastersExportedToXmlImportBackIntoTheCompany()
+        db.Execute("HomeCo", "INSERT INTO tblBrand (Name) VALUES ('Acme Brand')")
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "masters-" & Guid.NewGuid().ToString("N") & ".xml")
+        Call New BELMEVEL.Masters.MasterXML().Export(BELMEVEL.Masters.eMaster.Brand, file)
+        Assert.Contains("Acme Brand", IO.File.ReadAllText(file))
+        db.Execute("HomeCo", "DELETE FROM tblBrand WHERE Name = 'Acme Brand'")
+        Assert.True(New BELMEVEL.Masters.MasterXML().ImportAllMasters("HomeCo", IO.File.ReadAllText(file)))
+        Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM tblBrand WHERE Name = 'Acme Brand'").Rows.Count)
+    End Sub
+
+    ''' <summary>Runs action, typing each of answers into the input boxes it opens (OK), and closing the message boxes that follow.</summary>
+    Private Shared Sub Answering(ByVal answers As Queue(Of String), ByVal action As Action)
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim box As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
+                               If box Is Nothing Then Return
+                               If answers.Count = 0 Then box.Close() : Return
+                               Dim edit As TextBox = box.Controls.OfType(Of TextBox)().Single()
+                               edit.Text = answers.Dequeue()
+                               CType(box.AcceptButton, Button).PerformClick()
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ProjectScreenCreatesAUserDefinedFieldAndStoresItsValue()
+        OnScreen(WID.Masters.Accounts.Project,
+                 Sub(f)
+                     Press(f, Keys.Alt Or Keys.C)
+                     CType(Field(f, "txtName"), Control).Text = "Dam Works"
+                     Press(f, Keys.Control Or Keys.A)
+                     Answering(New Queue(Of String)({"Site Engineer"}), Sub() CType(Field(f, "cmdCreateUDFField"), Button).PerformClick())
+                     Answering(New Queue(Of String)({"R. Iyer"}), Sub() CType(Field(f, "cmdEnterUDFData"), Button).PerformClick())
+                 End Sub)
+        Assert.Equal(1, db.Query("HomeCo", "SELECT MT_PRIMARYID FROM S_MST_UDF WHERE MT_TABLE = 'Project' AND MT_FIELD = 'SITE_ENGINEER'").Rows.Count)
+        Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM Project WHERE Name = 'Dam Works' AND SITE_ENGINEER = 'R. Iyer'").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub LedgerListExportedToExcelImportsBackAsLedgers()
+        db.Execute("HomeCo", "INSERT INTO S_MST_LEDGER (Lm_Name) VALUES ('Kiran Traders')")
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "ledgers-" & Guid.NewGuid().ToString("N") & ".xls")
+        Call New BELMEVEL.Masters.ExportToExcel().CreateLedgerTemplate(file)
+        ' The user fills in the group column of the exported list.
+        Dim book As Syncfusion.XlsIO.IWorkbook = New Syncfusion.XlsIO.ExcelEngine().Excel.Workbooks.Open(file)
+        Dim row As Integer = Enumerable.Range(2, book.Worksheets(0).Rows.Length - 1).Single(Function(r) book.Worksheets(0).Range.Range(r, 1).Text = "Kiran Traders")
+        book.Worksheets(0).Range.Range(row, 2).Text = "Sundry Debtors"
+        book.SaveAs(file)
+        OnScreen(WID.Others.Import,
+                 Sub(f)
+                     CType(Field(f, "cmbEntity"), ComboBox).SelectedItem = "Ledger Master"
+                     CType(Field(f, "txtPath"), Control).Text = file
+                     Answering(New Queue(Of String)(), Sub() CType(Field(f, "btnImport"), Button).PerformClick())
+                 End Sub)
+        Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM LEDGER WHERE LedgerName = 'Kiran Traders' AND GroupName = 'Sundry Debtors'").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub AutoCreateScreensShowTheirGroupTreeAndGenerateButton()
+        For Each screen As Form In New Form() {New BELMEVEL.Masters.FrmAutoLedger, New BELMEVEL.Masters.FrmAutoUnitOfMeasurement}
+            Using screen
+                screen.Show()
+                Application.DoEvents()
+                Assert.True(CType(Field(screen, "tlAccounts"), Control).Visible)
+                Assert.Equal("Generate", CType(Field(screen, "cmdGenerate"), Control).Text)
+                Assert.StartsWith("Auto Create", CType(Field(screen, "lblTitle"), Label).Text)
+            End Using
+        Next
+    End Sub
+End Class
