@@ -16,7 +16,11 @@ Friend Class VoucherFactory
     ''' Returns the interface, so callers do not depend on a concrete provider class.
     ''' </summary>
     Public Function CreateDataProvider() As IVoucherDataProvider
-
+        Select Case msVoucherTypeAbbr
+            Case Global.BELMEVEL.VoucherType.Abbr.Payment : Return New VoucherPayment
+            Case Global.BELMEVEL.VoucherType.Abbr.Receipt : Return New VoucherReceipt
+            Case Else : Return New VoucherJournal(msVoucherTypeAbbr)
+        End Select
     End Function
 
 End Class
@@ -45,6 +49,9 @@ Friend MustInherit Class BaseVoucherDataProvider
     ''' </summary>
     Protected bIsSingleEntryMode As Boolean
 
+    ''' <summary>Guess: the ledgers a voucher's entry lists (the company schema has no cash/bank groups to narrow it).</summary>
+    Protected Const LedgerListQuery As String = "SELECT ID, Name FROM LEDGER ORDER BY Name"
+
     Protected Function GetEndOfListQuery() As String
 
     End Function
@@ -58,7 +65,7 @@ Friend MustInherit Class BaseVoucherDataProvider
     End Function
 
     Protected Function GetDataTable(ByVal sSQL As String) As DataTable
-
+        Return New Global.BELMEVEL.DBMisc().GetDataTableSQL(sSQL)
     End Function
 
 End Class
@@ -75,30 +82,31 @@ Friend Class VoucherPayment
     Private nvc As Hashtable
 
     Private Function GetQueryForFirstCrLedgerCombo(ByVal CurrencyID) As DataTable
-
+        Return GetDataTable(LedgerListQuery)
     End Function
 
     Private Function GetQueryForFirstDrLedgerCombo(ByVal currencyid) As DataTable
-
+        Return GetDataTable(LedgerListQuery)
     End Function
 
     ''' <summary>
     ''' iRow and CurrencyID are 0 when omitted.
     ''' </summary>
     Public Function GetDataForFirstLedgerCombo(ByVal sDrCr As String, Optional ByVal iRow As Integer = 0, Optional ByVal CurrencyID As Integer = 0) As DataTable Implements IVoucherDataProvider.GetDataForFirstLedgerCombo
-
+        If sDrCr = "Dr" Then Return GetQueryForFirstDrLedgerCombo(CurrencyID)
+        Return GetQueryForFirstCrLedgerCombo(CurrencyID)
     End Function
 
     Public Function GetDataForSecondLedgerCombo(ByVal sDrCr As String, Optional ByVal iRow As Integer = 0, Optional ByVal CurrencyID As Integer = 0) As DataTable Implements IVoucherDataProvider.GetDataForSecondLedgerCombo
-
+        Return GetDataForFirstLedgerCombo(sDrCr, iRow, CurrencyID)
     End Function
 
     Public Function IsFirstEntryDr() As Boolean Implements IVoucherDataProvider.IsFirstEntryDr
-
+        Return True
     End Function
 
     Public Function IsSecondRowDrCrFixed() As Boolean Implements IVoucherDataProvider.IsSecondRowDrCrFixed
-
+        Return True
     End Function
 
     Public Function GetColor1() As System.Drawing.Color Implements IVoucherDataProvider.GetColor1
@@ -139,22 +147,23 @@ Friend Class VoucherReceipt
     Public ReadOnly Property StartRow As Integer = 1 Implements IVoucherDataProvider.StartRow
 
     Private Function GetQueryForFirstCrLedgerCombo(ByVal CurrencyID As Integer) As DataTable
-
+        Return GetDataTable(LedgerListQuery)
     End Function
 
     Private Function GetQueryForFirstDrLedgerCombo(ByVal CurrencyID As Integer) As DataTable
-
+        Return GetDataTable(LedgerListQuery)
     End Function
 
     Public Function GetDataForFirstLedgerCombo(ByVal sDrCr As String, Optional ByVal iRow As Integer = 0, Optional ByVal CurrencyID As Integer = 0) As DataTable Implements IVoucherDataProvider.GetDataForFirstLedgerCombo
-
+        If sDrCr = "Dr" Then Return GetQueryForFirstDrLedgerCombo(CurrencyID)
+        Return GetQueryForFirstCrLedgerCombo(CurrencyID)
     End Function
 
     ''' <summary>
     ''' iRow and CurrencyID are 0 when omitted.
     ''' </summary>
     Public Function GetDataForSecondLedgerCombo(ByVal sDrCr As String, Optional ByVal iRow As Integer = 0, Optional ByVal CurrencyID As Integer = 0) As DataTable Implements IVoucherDataProvider.GetDataForSecondLedgerCombo
-
+        Return GetDataForFirstLedgerCombo(sDrCr, iRow, CurrencyID)
     End Function
 
     Public Function IsFirstEntryDr() As Boolean Implements IVoucherDataProvider.IsFirstEntryDr
@@ -162,7 +171,7 @@ Friend Class VoucherReceipt
     End Function
 
     Public Function IsSecondRowDrCrFixed() As Boolean Implements IVoucherDataProvider.IsSecondRowDrCrFixed
-
+        Return True
     End Function
 
     Public Function GetColor1() As System.Drawing.Color Implements IVoucherDataProvider.GetColor1

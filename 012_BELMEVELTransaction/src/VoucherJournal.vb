@@ -25,27 +25,31 @@ Friend Class VoucherJournal
     End Sub
 
     Private Function GetQueryForFirstCrLedgerCombo(ByVal CurrencyID As Integer) As DataTable
+        Return GetDataTable(LedgerListQuery)
     End Function
     ''' <summary>
     ''' CurrencyID is Object here but Integer in the Cr lookup; an Integer passed in is boxed.
     ''' </summary>
     Private Function GetQueryForFirstDrLedgerCombo(ByVal CurrencyID As Object) As DataTable
+        Return GetDataTable(LedgerListQuery)
     End Function
     ''' <summary>
     ''' Omitted iRow and CurrencyID arrive as 0, identical to passing 0.
     ''' </summary>
     Public Function GetDataForFirstLedgerCombo(ByVal sDrCr As String, Optional ByVal iRow As Integer = 0, Optional ByVal CurrencyID As Integer = 0) As DataTable Implements IVoucherDataProvider.GetDataForFirstLedgerCombo
-
+        If sDrCr = "Dr" Then Return GetQueryForFirstDrLedgerCombo(CurrencyID)
+        Return GetQueryForFirstCrLedgerCombo(CurrencyID)
     End Function
 #End Region
 
 #Region "Ledger combo -  second row   -   credit"
     Public Function GetDataForSecondLedgerCombo(ByVal sDrCr As String, Optional ByVal iRow As Integer = 0, Optional ByVal CurrencyID As Integer = 0) As DataTable Implements IVoucherDataProvider.GetDataForSecondLedgerCombo
-
+        Return GetDataForFirstLedgerCombo(sDrCr, iRow, CurrencyID)
     End Function
 #End Region
 
     Public Function IsFirstEntryDr() As Boolean Implements IVoucherDataProvider.IsFirstEntryDr
+        Return True
     End Function
 
     Public Function IsSecondRowDrCrFixed() As Boolean Implements IVoucherDataProvider.IsSecondRowDrCrFixed

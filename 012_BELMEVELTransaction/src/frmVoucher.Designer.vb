@@ -2,6 +2,7 @@
 Partial Class frmVoucher
 #Region "Constructor"
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        MyBase.Dispose(disposing)
     End Sub
     Friend WithEvents pnlFormtoIssue As System.Windows.Forms.FlowLayoutPanel
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
@@ -100,6 +101,87 @@ Partial Class frmVoucher
     ' It can be modified using the Windows Form Designer.  
     ' Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.pnlTop = New BorderPanel()
+        Me.lbl_VoucherTypeName = New System.Windows.Forms.Label()
+        Me.lbl_No = New System.Windows.Forms.Label()
+        Me.txtVoucherNo = New Landevel.UI.XpTextBoxFilter()
+        Me.lbl_ReferenceNo = New System.Windows.Forms.Label()
+        Me.txt_ReferenceNo = New Landevel.UI.XpTextBoxFilter()
+        Me.DTP_VoucherDate = New BELMEVEL.UI.Controls.TallyDate()
+        Me.grd = New GridExtensions.DataEntryGrid()
+        Me.TotalsPanel1 = New TotalsPanel()
+        Me.pnlBottom = New FlowLayoutBorderPanel()
+        Me.lbl_Narration = New System.Windows.Forms.Label()
+        Me.txt_Narration = New Landevel.UI.XpTextBoxFilter()
+        Me.pnlTop.SuspendLayout()
+        Me.pnlBottom.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'pnlTop
+        '
+        Me.pnlTop.Controls.Add(Me.lbl_VoucherTypeName)
+        Me.pnlTop.Controls.Add(Me.lbl_No)
+        Me.pnlTop.Controls.Add(Me.txtVoucherNo)
+        Me.pnlTop.Controls.Add(Me.lbl_ReferenceNo)
+        Me.pnlTop.Controls.Add(Me.txt_ReferenceNo)
+        Me.pnlTop.Controls.Add(Me.DTP_VoucherDate)
+        Me.pnlTop.Dock = System.Windows.Forms.DockStyle.Top
+        Me.pnlTop.Name = "pnlTop"
+        Me.pnlTop.Size = New System.Drawing.Size(640, 32)
+        Me.lbl_VoucherTypeName.Location = New System.Drawing.Point(6, 8)
+        Me.lbl_VoucherTypeName.Name = "lbl_VoucherTypeName"
+        Me.lbl_VoucherTypeName.Size = New System.Drawing.Size(100, 16)
+        Me.lbl_No.Location = New System.Drawing.Point(110, 8)
+        Me.lbl_No.Name = "lbl_No"
+        Me.lbl_No.Size = New System.Drawing.Size(30, 16)
+        Me.lbl_No.Text = "No."
+        Me.txtVoucherNo.Location = New System.Drawing.Point(140, 5)
+        Me.txtVoucherNo.Name = "txtVoucherNo"
+        Me.txtVoucherNo.Size = New System.Drawing.Size(80, 20)
+        Me.lbl_ReferenceNo.Location = New System.Drawing.Point(230, 8)
+        Me.lbl_ReferenceNo.Name = "lbl_ReferenceNo"
+        Me.lbl_ReferenceNo.Size = New System.Drawing.Size(40, 16)
+        Me.lbl_ReferenceNo.Text = "Ref:"
+        Me.txt_ReferenceNo.Location = New System.Drawing.Point(270, 5)
+        Me.txt_ReferenceNo.Name = "txt_ReferenceNo"
+        Me.txt_ReferenceNo.Size = New System.Drawing.Size(120, 20)
+        Me.DTP_VoucherDate.Location = New System.Drawing.Point(520, 5)
+        Me.DTP_VoucherDate.Name = "DTP_VoucherDate"
+        Me.DTP_VoucherDate.Size = New System.Drawing.Size(90, 20)
+        '
+        'grd
+        '
+        Me.grd.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.grd.Name = "grd"
+        Me.TotalsPanel1.BindToGrid = Me.grd
+        Me.TotalsPanel1.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.TotalsPanel1.Name = "TotalsPanel1"
+        Me.TotalsPanel1.Size = New System.Drawing.Size(640, 20)
+        Me.pnl_grdContainer.Controls.Add(Me.grd)
+        Me.pnl_grdContainer.Controls.Add(Me.TotalsPanel1)
+        Me.pnl_grdContainer.Controls.Add(Me.pnlBottom)
+        '
+        'pnlBottom
+        '
+        Me.pnlBottom.Controls.Add(Me.lbl_Narration)
+        Me.pnlBottom.Controls.Add(Me.txt_Narration)
+        Me.pnlBottom.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.pnlBottom.Name = "pnlBottom"
+        Me.pnlBottom.Size = New System.Drawing.Size(640, 30)
+        Me.lbl_Narration.Name = "lbl_Narration"
+        Me.lbl_Narration.Size = New System.Drawing.Size(70, 20)
+        Me.lbl_Narration.Text = "Narration:"
+        Me.txt_Narration.Name = "txt_Narration"
+        Me.txt_Narration.Size = New System.Drawing.Size(400, 20)
+        '
+        'frmVoucher
+        '
+        Me.ClientSize = New System.Drawing.Size(640, 400)
+        Me.Controls.Add(Me.pnlTop)
+        Me.Name = "frmVoucher"
+        Me.pnlTop.ResumeLayout(False)
+        Me.pnlBottom.ResumeLayout(False)
+        Me.ResumeLayout(False)
     End Sub
 
 #End Region

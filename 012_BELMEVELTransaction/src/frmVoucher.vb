@@ -175,9 +175,10 @@ Public Class frmVoucher
 
     Private Property ExtraData(ByVal rowIndex As Integer) As System.Collections.Hashtable
         Get
-            Return Nothing
+            Return CType(grd(rowIndex, eCol.ExtraData).Tag, System.Collections.Hashtable)
         End Get
         Set(ByVal value As System.Collections.Hashtable)
+            grd(rowIndex, eCol.ExtraData).Tag = value
         End Set
     End Property
 
@@ -197,17 +198,19 @@ Public Class frmVoucher
 
     Private Property VDP() As IVoucherDataProvider
         Get
-            Return Nothing
+            Return _VDP
         End Get
 
         Set(ByVal vdp As IVoucherDataProvider)
+            _VDP = vdp
         End Set
     End Property
     Public Property VoucherTypeID() As Integer
         Get
-            Return 0
+            Return MyBase.VoucherTypeID
         End Get
         Set(ByVal Value As Integer)
+            MyBase.VoucherTypeID = Value
         End Set
     End Property
 
@@ -227,6 +230,7 @@ Public Class frmVoucher
 
     Public Sub New(ByVal iVoucherTypeID As Integer, ByVal bDummyAddMode As Boolean)
         MyBase.New(iVoucherTypeID)
+        InitializeComponent()
     End Sub
 
     ''' <summary>
@@ -288,7 +292,8 @@ Public Class frmVoucher
     ''' rowIndex, colIndex and Cancel are ByRef, so values assigned here flow back to the code that
     ''' raised the call.
     ''' </summary>
-    Private Sub grd_ValidateCell(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean)
+    Private Sub grd_ValidateCell(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean) Handles grd.ValidateCell
+        Cancel = Not ValidateGridDoubleEntry(rowIndex, colIndex, value, ID)
     End Sub
 
     Private Sub grd_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -369,9 +374,12 @@ Public Class frmVoucher
     End Function
 
     Private Function AddNewRow(ByVal rowIndex As Integer, ByVal bFromNarrationRow As Boolean, ByVal IsDrRow As Boolean) As Integer
+        grd.RowCount += 1
+        Return DrCrStyleRow(grd.RowCount, IsDrRow)
     End Function
 
     Protected Overrides Sub AfterMasterSave2(ByVal e As BELMEVEL.MasterSaveEventArgs)
+        LoadVoucher(0)
     End Sub
 
 
@@ -385,6 +393,10 @@ Public Class frmVoucher
     ''' Results come back through the two ByRef arguments rather than a return value.
     ''' </summary>
     Private Sub CalculateDebitCreditTotal(ByRef cDebitAmount As Decimal, ByRef cCreditAmount As Decimal)
+        For r As Integer = iStartRow To grd.RowCount
+            cDebitAmount += grd.GetDecimal(r, eCol.DebitAmt)
+            cCreditAmount += grd.GetDecimal(r, eCol.CreditAmt)
+        Next
     End Sub
 
     Private Function CalculateTotalInterest(ByVal ILL As InterestCollections) As Decimal
@@ -500,6 +512,10 @@ Public Class frmVoucher
     End Function
 
     Private Function DrCrStyleRow(ByVal rowIndex As Integer, ByVal IsDr As Boolean, Optional ByVal AA As AccountingAllocation = Nothing) As Integer
+        grd(rowIndex, eCol.DrCr).Text = If(IsDr, "Dr", "Cr")
+        grd(rowIndex, eCol.DebitAmt).ReadOnly = Not IsDr
+        grd(rowIndex, eCol.CreditAmt).ReadOnly = IsDr
+        Return rowIndex
     End Function
 
 #End Region
@@ -508,6 +524,15 @@ Public Class frmVoucher
 #Region "Public Methods"
 
     Public Sub EmptyFill() Implements ITransaction.EmptyFill
+        grd.RowCount = 0
+        grd.RowCount = DefaultRows
+        DrCrStyleRow(iStartRow, VDP.IsFirstEntryDr())
+        DrCrStyleRow(iStartRow + 1, Not VDP.IsFirstEntryDr())
+        DTP_VoucherDate.Value = Date.Today
+        txtVoucherNo.Text = String.Empty
+        txt_ReferenceNo.Text = String.Empty
+        txt_Narration.Text = String.Empty
+        ShowDebitCreditTotal()
     End Sub
 
     Private Sub emptyMemorize()
@@ -563,6 +588,11 @@ Public Class frmVoucher
 
 
     Private Function GetAccountingAllocationObject(ByVal rowIndex As Integer) As AccountingAllocation
+        Dim AA As New AccountingAllocation
+        AA.LedgerID = CInt(GetProperty(rowIndex, "LedgerID"))
+        AA.IsDeemedPositive = grd(rowIndex, eCol.DrCr).Text = "Dr"
+        AA.Amount = grd.GetDecimal(rowIndex, If(AA.IsDeemedPositive, eCol.DebitAmt, eCol.CreditAmt))
+        Return AA
     End Function
 
     Private Function GetAmountToCalulateTDS(ByVal TDSTaxLedger As Integer) As Decimal
@@ -579,6 +609,8 @@ Public Class frmVoucher
     End Function
 
     Private Function GetDataTableForLedger(ByVal rowIndex As Integer, ByVal sDrCr As String) As DataTable
+        If rowIndex = VDP.StartRow Then Return VDP.GetDataForFirstLedgerCombo(sDrCr, rowIndex, CurrencyID)
+        Return VDP.GetDataForSecondLedgerCombo(sDrCr, rowIndex, CurrencyID)
     End Function
 
     Private Function GetDataTableForVoucherClass(ByVal rowIndex As Integer, ByVal sDrCr As String) As DataTable
@@ -609,7 +641,8 @@ Public Class frmVoucher
     End Sub
 
     Private Function GetProperty(ByVal rowIndex As Integer, ByVal key As Object) As Object
-        Return Nothing
+        If ExtraData(rowIndex) Is Nothing Then Return Nothing
+        Return ExtraData(rowIndex)(key)
     End Function
 
     Private Sub GetAmountAndIdServiceTax(ByVal ServiceCategoryID As Integer, ByRef lId As Integer, ByRef sAmount As Decimal)
@@ -669,6 +702,7 @@ Public Class frmVoucher
     End Sub
 
     Private Sub GetVoucherObject()
+        voucher = CType(Activator.CreateInstance(If(GetType(GeneralVoucher).Assembly.GetType("DRADEREL." & Text), GetType(GeneralVoucher))), GeneralVoucher)
     End Sub
 
     Private Function GetVoucherTypeID(ByVal VouchersID As Integer) As Integer
@@ -697,10 +731,25 @@ Public Class frmVoucher
     End Function
 
     Private Function IfTotalsNotEqualThenAddNewRow(ByVal rowIndex As Integer, ByVal bFromNarrationRow As Boolean) As Boolean
-
+        Dim debit, credit As Decimal
+        CalculateDebitCreditTotal(debit, credit)
+        If debit = credit OrElse rowIndex < grd.RowCount Then Return False
+        AddNewRow(rowIndex, bFromNarrationRow, debit < credit)
+        Return True
     End Function
 
     Private Sub InitializeGrid()
+        grd.ColCount = eCol.CreditAmt
+        grd.SetHeaderName(eCol.DrCr, "Dr/Cr")
+        grd.SetHeaderName(eCol.Particulars, "Particulars")
+        grd.SetHeaderName(eCol.DebitAmt, "Debit")
+        grd.SetHeaderName(eCol.CreditAmt, "Credit")
+        For Each c As eCol In New eCol() {eCol.ExtraData, eCol.Narration, eCol.BillDate, eCol.BillName, eCol.BillAmount}
+            grd.SetColVisible(c, False)
+        Next
+        grd.SetColumnWidth(eCol.Particulars, 300)
+        grd.SetColumnFormat(eCol.DebitAmt, "N2")
+        grd.SetColumnFormat(eCol.CreditAmt, "N2")
     End Sub
 
     Private Sub InsertBillwiseRow(ByVal rowindex As Integer, ByVal TBL As TaxBillAllocations)
@@ -799,8 +848,8 @@ Public Class frmVoucher
     End Function
 
     Protected Overrides Sub LoadVoucher(ByVal VouchNo As Integer)
-
-
+        MyBase.LoadVoucher(VouchNo)
+        If VouchNo = 0 Then EmptyFill()
     End Sub
     ''' <summary>
     ''' A boxed Integer held in an Object variable binds here at compile time, not to the Integer
@@ -816,7 +865,10 @@ Public Class frmVoucher
 
 
     Private Sub OnVoucherTypeChange()
-
+        ' The gallery names the type (VoucherType.Name); its abbreviation is 004's constant of that name.
+        Dim abbr As System.Reflection.FieldInfo = GetType(Global.BELMEVEL.VoucherType.Abbr).GetField(Text.Replace(" ", "_"))
+        VDP = New VoucherFactory(If(abbr Is Nothing, Text, CStr(abbr.GetValue(Nothing)))).CreateDataProvider()
+        lbl_VoucherTypeName.Text = Text
     End Sub
     Private Sub VisibleNameOnReceipt()
 
@@ -840,7 +892,11 @@ Public Class frmVoucher
     ''' never reaches the focused control, grd_KeyDown or frmVoucher_KeyDown.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
-
+        If keyData = (Keys.Control Or Keys.A) Then
+            If ValidateForm() Then Save()
+            Return True
+        End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub RefreshDetailsRow(ByVal rowIndex As Integer)
@@ -872,7 +928,19 @@ Public Class frmVoucher
     End Function
 
     Protected Overrides Sub Save()
-
+        If Not grd.SaveGrid() Then Exit Sub
+        GetVoucherObject()
+        SetDefaultValuesInDRADERELObject()
+        For r As Integer = iStartRow To grd.RowCount
+            If GetProperty(r, "LedgerID") IsNot Nothing Then voucher.LIST_ACCOUNTINGALLOCATIONS.Add(GetAccountingAllocationObject(r))
+        Next
+        Try
+            voucher.Save()
+        Catch ex As ApplicationException
+            ShowErrorMsgBox(ex.Message)
+            Exit Sub
+        End Try
+        OnMasterSave(New BELMEVEL.MasterSaveEventArgs With {.VouchersID = voucher.PrimaryKeyID, .Success = True})
     End Sub
 
     Private Function SequenceFormLoad(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal ledgerID As Integer) As Boolean
@@ -894,7 +962,11 @@ Public Class frmVoucher
     Private Sub SetCurBalanceOfLedgerCombo(ByVal ID As Integer)
     End Sub
     Private Sub SetDefaultValuesInDRADERELObject()
-
+        voucher.VoucherTypeID = VoucherTypeID
+        voucher.VoucherNumber = txtVoucherNo.Text
+        voucher.VoucherDate = DTP_VoucherDate.Value
+        voucher.Reference = txt_ReferenceNo.Text
+        voucher.Narration = txt_Narration.Text
     End Sub
 
     Private Sub SetFormToIssue(ByVal TaxclassificationID As Integer)
@@ -920,6 +992,10 @@ Public Class frmVoucher
     ''' sees when the caller omits the argument.
     ''' </summary>
     Private Sub ShowDebitCreditTotal(Optional ByVal rowIndex As Integer = -1)
+        Dim debit, credit As Decimal
+        CalculateDebitCreditTotal(debit, credit)
+        TotalsPanel1(eCol.DebitAmt) = debit.ToString("N2")
+        TotalsPanel1(eCol.CreditAmt) = credit.ToString("N2")
     End Sub
     Private Sub ShowNegativeCashBalance(ByVal rowIndex As Integer, ByVal colIndex As Integer)
     End Sub
@@ -946,7 +1022,24 @@ Public Class frmVoucher
 
     End Sub
     Private Function ValidateGridDoubleEntry(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal sValue As String, ByVal iID As Integer) As Boolean
-
+        Select Case colIndex
+            Case eCol.DrCr
+                If sValue <> "Dr" AndAlso sValue <> "Cr" Then Return False
+                DrCrStyleRow(rowIndex, sValue = "Dr")
+            Case eCol.Particulars
+                Dim found As DataRow() = GetDataTableForLedger(rowIndex, grd(rowIndex, eCol.DrCr).Text).Select("Name = '" & sValue.Replace("'", "''") & "'")
+                If found.Length = 0 Then
+                    grd.Notify(Text, "No ledger of that name.", rowIndex, colIndex)
+                    Return False
+                End If
+                ExtraData(rowIndex) = New Hashtable From {{"LedgerID", CInt(found(0)("ID"))}}
+            Case eCol.DebitAmt, eCol.CreditAmt
+                If sValue <> String.Empty AndAlso Not IsNumeric(sValue) Then Return False
+                grd.SetText(rowIndex, colIndex, sValue)
+                ShowDebitCreditTotal(rowIndex)
+                IfTotalsNotEqualThenAddNewRow(rowIndex, False)
+        End Select
+        Return True
     End Function
 
     Private Function HaspnlPaymentPeriodSetVisible() As Boolean
@@ -969,7 +1062,10 @@ Public Class frmVoucher
     Private Sub frmVoucher_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
     End Sub
 
-    Private Sub frmVoucher_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmVoucher_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        OnVoucherTypeChange()
+        InitializeGrid()
+        LoadVoucher(0)
     End Sub
 
     Private Sub frmVoucher_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
