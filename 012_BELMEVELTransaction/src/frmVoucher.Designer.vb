@@ -176,9 +176,10 @@ Partial Class frmVoucher
         '
         'frmVoucher
         '
-        Me.ClientSize = New System.Drawing.Size(640, 400)
+        Me.ClientSize = New System.Drawing.Size(1000, 480)
         Me.Controls.Add(Me.pnlTop)
         Me.Name = "frmVoucher"
+        Me.pnl_grdContainer.BringToFront()
         Me.pnlTop.ResumeLayout(False)
         Me.pnlBottom.ResumeLayout(False)
         Me.ResumeLayout(False)
