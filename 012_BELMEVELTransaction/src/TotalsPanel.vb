@@ -83,6 +83,12 @@ Imports Syncfusion.Windows.Forms.Grid
             lab.Left = x
             x += lab.Width
         Next lab
+
+        ' The totals set through Item, each right-aligned under its column.
+        For Each colIndex As Integer In mHt.Keys
+            Dim rc As Rectangle = mGrd.RangeInfoToRectangle(GridRangeInfo.Cell(0, colIndex))
+            TextRenderer.DrawText(e.Graphics, CStr(mHt(colIndex)), Font, New Rectangle(rc.Left, 0, rc.Width, Height), ForeColor, TextFormatFlags.Right Or TextFormatFlags.VerticalCenter)
+        Next
     End Sub
 
 

@@ -156,6 +156,7 @@ Partial Class frmVoucher
         Me.TotalsPanel1.BindToGrid = Me.grd
         Me.TotalsPanel1.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.TotalsPanel1.Name = "TotalsPanel1"
+        Me.TotalsPanel1.StartColor = System.Drawing.Color.White
         Me.TotalsPanel1.Size = New System.Drawing.Size(640, 20)
         Me.pnl_grdContainer.Controls.Add(Me.grd)
         Me.pnl_grdContainer.Controls.Add(Me.TotalsPanel1)
