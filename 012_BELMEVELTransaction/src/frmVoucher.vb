@@ -1028,11 +1028,11 @@ Public Class frmVoucher
                 DrCrStyleRow(rowIndex, sValue = "Dr")
             Case eCol.Particulars
                 Dim found As DataRow() = GetDataTableForLedger(rowIndex, grd(rowIndex, eCol.DrCr).Text).Select("Name = '" & sValue.Replace("'", "''") & "'")
-                If found.Length = 0 Then
+                If found.Length = 0 AndAlso sValue <> String.Empty Then
                     grd.Notify(Text, "No ledger of that name.", rowIndex, colIndex)
                     Return False
                 End If
-                ExtraData(rowIndex) = New Hashtable From {{"LedgerID", CInt(found(0)("ID"))}}
+                ExtraData(rowIndex) = If(found.Length = 0, Nothing, New Hashtable From {{"LedgerID", CInt(found(0)("ID"))}})
             Case eCol.DebitAmt, eCol.CreditAmt
                 If sValue <> String.Empty AndAlso Not IsNumeric(sValue) Then Return False
                 grd.SetText(rowIndex, colIndex, sValue)
