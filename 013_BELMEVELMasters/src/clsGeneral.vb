@@ -1,9 +1,10 @@
 ''' <summary>Helpers the list screens share: number formats and the item master's entry mode.</summary>
 Public Class clsGeneral
-    ''' <summary>The display format of prices: grouped, with PriceDecimalDigits decimals.</summary>
-    Public Function GetPriceDecimalFormatter() As String
-        Dim digits As Integer = Utils.iMyReal(GetConfigValue("PriceDecimalDigits"))
-        Return "#,##0" & If(digits > 0, "." & New String("0"c, digits), "")
+    ''' <summary>The number format of prices (a grid column's format provider): the current culture's, with PriceDecimalDigits decimals.</summary>
+    Public Function GetPriceDecimalFormatter() As IFormatProvider
+        Dim format As Globalization.NumberFormatInfo = CType(Globalization.CultureInfo.CurrentCulture.NumberFormat.Clone(), Globalization.NumberFormatInfo)
+        format.NumberDecimalDigits = Utils.iMyReal(GetConfigValue("PriceDecimalDigits"))
+        Return format
     End Function
 
     ''' <summary>"New" starts a blank entry in the item master; other tasks keep what it shows.</summary>
