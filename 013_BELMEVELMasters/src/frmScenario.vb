@@ -93,6 +93,7 @@ Partial Friend Class frmScenario
 #Region "Form level Events"
 
 	Private Sub frmScenario_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+		scenario = TPPIAPI.Factory.CreateScenario(-1)
 		FillIncludeExcludeList()
 	End Sub
 
@@ -366,7 +367,7 @@ Partial Friend Class frmScenario
 	End Function
 
 	Public Function Save() As Boolean Implements IDataEntry.Save
-		InternalSave()
+		Return InternalSave()
 	End Function
 
 	Public Function SaveAs() As Boolean Implements IDataEntry.SaveAs
