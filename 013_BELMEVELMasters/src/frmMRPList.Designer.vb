@@ -69,11 +69,11 @@ Partial Class frmMRPList
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.ClientSize = New System.Drawing.Size(760, 638)
-        Me.Controls.Add(Me.grd)
+        Me.pnlOuterSub.Controls.Add(Me.grd)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "frmMRPList"
         Me.Text = "MRP Card"
-        Me.Controls.SetChildIndex(Me.grd, 0)
+        Me.pnlOuterSub.Controls.SetChildIndex(Me.grd, 0)
         CType(Me.grd, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.grdView, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)

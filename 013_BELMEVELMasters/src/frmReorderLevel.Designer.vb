@@ -112,8 +112,8 @@ Partial Class frmReorderLevel
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(774, 454)
-        Me.Controls.Add(Me.grd)
-        Me.Controls.Add(Me.Panel1)
+        Me.pnlOuterSub.Controls.Add(Me.grd)
+        Me.pnlOuterSub.Controls.Add(Me.Panel1)
         Me.KeyPreview = True
         Me.Name = "frmReorderLevel"
         Me.ShowProgress = False

@@ -46,7 +46,7 @@ Partial Class frmScenario
 		'lbl_Name
 		'
 		Me.lbl_Name.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
-		Me.lbl_Name.Location = New System.Drawing.Point(680, 120)
+		Me.lbl_Name.Location = New System.Drawing.Point(8, 8)
 		Me.lbl_Name.Name = "lbl_Name"
 		Me.lbl_Name.Size = New System.Drawing.Size(104, 16)
 		Me.lbl_Name.TabIndex = 0
@@ -54,7 +54,7 @@ Partial Class frmScenario
 		'
 		'txt_Name
 		'
-		Me.txt_Name.Location = New System.Drawing.Point(808, 120)
+		Me.txt_Name.Location = New System.Drawing.Point(136, 8)
 		Me.txt_Name.MaxLength = 35
 		Me.txt_Name.Name = "txt_Name"
 		Me.txt_Name.Size = New System.Drawing.Size(224, 17)
@@ -64,7 +64,7 @@ Partial Class frmScenario
 		'
 		Me.Chk_Include.Checked = False
 		Me.Chk_Include.CheckState = System.Windows.Forms.CheckState.Unchecked
-		Me.Chk_Include.Location = New System.Drawing.Point(808, 168)
+		Me.Chk_Include.Location = New System.Drawing.Point(136, 56)
 		Me.Chk_Include.Name = "Chk_Include"
 		Me.Chk_Include.Size = New System.Drawing.Size(96, 16)
 		Me.Chk_Include.TabIndex = 5
@@ -74,7 +74,7 @@ Partial Class frmScenario
 		'
 		Me.Chk_Exclude.Checked = False
 		Me.Chk_Exclude.CheckState = System.Windows.Forms.CheckState.Unchecked
-		Me.Chk_Exclude.Location = New System.Drawing.Point(808, 240)
+		Me.Chk_Exclude.Location = New System.Drawing.Point(136, 128)
 		Me.Chk_Exclude.Name = "Chk_Exclude"
 		Me.Chk_Exclude.Size = New System.Drawing.Size(104, 16)
 		Me.Chk_Exclude.TabIndex = 7
@@ -84,7 +84,7 @@ Partial Class frmScenario
 		'
 		Me.Chk_Tracking.Checked = False
 		Me.Chk_Tracking.CheckState = System.Windows.Forms.CheckState.Unchecked
-		Me.Chk_Tracking.Location = New System.Drawing.Point(680, 312)
+		Me.Chk_Tracking.Location = New System.Drawing.Point(8, 200)
 		Me.Chk_Tracking.Name = "Chk_Tracking"
 		Me.Chk_Tracking.Size = New System.Drawing.Size(128, 16)
 		Me.Chk_Tracking.TabIndex = 9
@@ -93,7 +93,7 @@ Partial Class frmScenario
 		'lbl_Include
 		'
 		Me.lbl_Include.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
-		Me.lbl_Include.Location = New System.Drawing.Point(680, 168)
+		Me.lbl_Include.Location = New System.Drawing.Point(8, 56)
 		Me.lbl_Include.Name = "lbl_Include"
 		Me.lbl_Include.Size = New System.Drawing.Size(88, 16)
 		Me.lbl_Include.TabIndex = 4
@@ -102,7 +102,7 @@ Partial Class frmScenario
 		'lbl_Exclude
 		'
 		Me.lbl_Exclude.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
-		Me.lbl_Exclude.Location = New System.Drawing.Point(680, 240)
+		Me.lbl_Exclude.Location = New System.Drawing.Point(8, 128)
 		Me.lbl_Exclude.Name = "lbl_Exclude"
 		Me.lbl_Exclude.Size = New System.Drawing.Size(88, 16)
 		Me.lbl_Exclude.TabIndex = 6
@@ -116,7 +116,7 @@ Partial Class frmScenario
 		Me.lst_Include.Enabled = False
 		Me.lst_Include.IntegralHeight = False
 		Me.lst_Include.ItemHeight = 16
-		Me.lst_Include.Location = New System.Drawing.Point(808, 192)
+		Me.lst_Include.Location = New System.Drawing.Point(136, 80)
 		Me.lst_Include.Name = "lst_Include"
 		Me.lst_Include.Size = New System.Drawing.Size(224, 32)
 		Me.lst_Include.TabIndex = 17
@@ -129,7 +129,7 @@ Partial Class frmScenario
 		Me.lst_Exclude.Enabled = False
 		Me.lst_Exclude.IntegralHeight = False
 		Me.lst_Exclude.ItemHeight = 16
-		Me.lst_Exclude.Location = New System.Drawing.Point(808, 264)
+		Me.lst_Exclude.Location = New System.Drawing.Point(136, 152)
 		Me.lst_Exclude.Name = "lst_Exclude"
 		Me.lst_Exclude.Size = New System.Drawing.Size(224, 32)
 		Me.lst_Exclude.TabIndex = 18
