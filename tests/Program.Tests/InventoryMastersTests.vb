@@ -34,6 +34,18 @@ Public Class InventoryMastersTests
         Return screen.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly).GetValue(screen)
     End Function
 
+    ''' <summary>True when the top-most control at the middle of ctl (searched down from the screen) is ctl or one of its parts.</summary>
+    Private Shared Function ShowsOnTop(ByVal screen As Form, ByVal ctl As Control) As Boolean
+        Dim pt As Drawing.Point = ctl.PointToScreen(New Drawing.Point(ctl.Width \ 2, ctl.Height \ 2))
+        Dim found As Control = screen
+        Do
+            Dim child As Control = found.GetChildAtPoint(found.PointToClient(pt))
+            If child Is Nothing Then Exit Do
+            found = child
+        Loop
+        Return found Is ctl OrElse ctl.Contains(found)
+    End Function
+
     Private Shared Sub Press(ByVal screen As Form, ByVal keys As Keys)
         screen.GetType().GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(screen, New Object() {New Message, keys})
     End Sub
@@ -52,6 +64,7 @@ Public Class InventoryMastersTests
             Dim rows As DataTable = CType(CType(Field(list, "grd"), Control).GetType().GetProperty("DataSource").GetValue(Field(list, "grd")), DataTable)
             Dim soap As DataRow = rows.Select("ItemName = 'Soap Bar'").Single()
             Assert.Equal(42.5D, CDec(soap("MRP")))
+            Assert.True(ShowsOnTop(list, CType(Field(list, "grd"), Control)))
         Finally
             main.Hide()
             main.Dispose()
@@ -74,6 +87,42 @@ Public Class InventoryMastersTests
             Dim saved As DataTable = db.Query("HomeCo", "SELECT PkScenarioID FROM tblScenario WHERE Name = 'Plan 2027'")
             Assert.Equal(1, saved.Rows.Count)
             Assert.Equal(1, db.Query("HomeCo", "SELECT * FROM tblScenario_Include WHERE fkScenarioID = " & CInt(saved.Rows(0)(0)) & " AND fkPrimaryID = " & receiptID).Rows.Count)
+        Finally
+            main.Hide()
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ReorderLevelScreenShowsItsItemGrid()
+        Dim main As MDIMain = MDIMain.DefInstance
+        Dim shown As New List(Of String)
+        Try
+            main.Show()
+            Dim screen As Form = Open(main, WID.Masters.Inventory.ReorderLevels, shown)
+            Assert.True(ShowsOnTop(screen, CType(Field(screen, "grd"), Control)))
+        Finally
+            main.Hide()
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub StockItemAttributesScreenShowsItsLabelledFieldsOnItsTabs()
+        Dim main As MDIMain = MDIMain.DefInstance
+        Dim shown As New List(Of String)
+        Try
+            main.Show()
+            Dim screen As Form = Open(main, WID.Masters.Inventory.ItemAttributes, shown)
+            Assert.Empty(shown)
+            Dim fields As List(Of Control) = screen.GetType().GetFields(BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.DeclaredOnly) _
+                .Where(Function(f) GetType(Control).IsAssignableFrom(f.FieldType)).Select(Function(f) CType(f.GetValue(screen), Control)).ToList()
+            Assert.Equal(129, fields.Count)
+            Assert.All(fields, Sub(c) Assert.True(c IsNot Nothing AndAlso screen.Contains(c)))
+            Assert.All(fields.OfType(Of Label)(), Sub(l) Assert.NotEqual("", l.Text))
+            Dim tabs As TabControl = CType(Field(screen, "TabControl1"), TabControl)
+            Assert.Equal({"General", "Advanced", "Supplier", "Attributes", "Excise Manufacturing"}, tabs.TabPages.Cast(Of TabPage)().Select(Function(p) p.Text).ToArray())
+            Assert.True(ShowsOnTop(screen, CType(Field(screen, "txtName"), Control)))
         Finally
             main.Hide()
             main.Dispose()
