@@ -830,7 +830,7 @@ End Class
 
     Public Sub New(ByVal bLoadAllData As Boolean)
 
-        MyBase.New(Nothing, Nothing)
+        MyBase.New("ItemAttribute", "ItemAttributeID", bLoadAllData)
 
     End Sub
 
@@ -844,7 +844,7 @@ End Class
     Public Sub New(ByVal sFilter As String)
 
         ' The caller's filter string is passed through unchanged to the master view.
-        MyBase.New(Nothing, Nothing, sFilter)
+        MyBase.New("ItemAttribute", "ItemAttributeID", sFilter)
 
     End Sub
 
@@ -853,7 +853,7 @@ End Class
 #Region " IItemAttributeView Members "
 
     Public Function CreateStockItemAttribute() As IItemAttribute Implements IItemAttributeView.CreateStockItemAttribute
-
+        Return CType(MyBase.BaseCreate(), IItemAttribute)
     End Function
 
 

@@ -34,7 +34,7 @@ Partial Public Class ItemAttribute
 
         ' The DataRow indexer throws ArgumentException if the row has no ItemAttributeID
         ' column. The value reaches Load as Object, with no conversion here.
-        LoadSingleRowFromDatabase(row("ItemAttributeID"))
+        If Not IsDBNull(row("ItemAttributeID")) Then LoadSingleRowFromDatabase(row("ItemAttributeID"))
     End Sub
 
     ''' <summary>
@@ -138,9 +138,10 @@ Partial Public Class ItemAttribute
 
     Public Property Description() As String Implements IItemAttribute.Description
         Get
-            Return Nothing
+            Return CStr(GetColumnValue("Description", ""))
         End Get
         Set(ByVal Value As String)
+            SetColumnValue("Description", Value)
         End Set
     End Property
 
@@ -178,9 +179,10 @@ Partial Public Class ItemAttribute
 
     Public Property ItemAttributeName() As String Implements IItemAttribute.ItemAttributeName
         Get
-            Return Nothing
+            Return CStr(GetColumnValue("Name", ""))
         End Get
         Set(ByVal Value As String)
+            SetColumnValue("Name", Value)
         End Set
     End Property
 
@@ -210,9 +212,10 @@ Partial Public Class ItemAttribute
 
     Public Property Remarks() As String Implements IItemAttribute.Remarks
         Get
-            Return Nothing
+            Return CStr(GetColumnValue("Remarks", ""))
         End Get
         Set(ByVal Value As String)
+            SetColumnValue("Remarks", Value)
         End Set
     End Property
 
@@ -703,7 +706,9 @@ Partial Public Class ItemAttribute
     Public Overrides Sub Delete()
     End Sub
 
+    ''' <summary>Writes the template's row (a new one is inserted and takes its key).</summary>
     Public Overrides Sub Save()
+        _view.UpdateBaseView(Me)
     End Sub
 
     Public Sub SaveAs(ByVal newName As String) Implements IItemAttribute.SaveAs

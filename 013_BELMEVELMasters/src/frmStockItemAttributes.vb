@@ -581,8 +581,13 @@ Partial Public Class frmStockItemAttributes
     End Sub
 
 
+    ''' <summary>Saves the template being entered: its name, description and remarks.</summary>
     Private Function InternalSave() As Boolean
-
+        SIAttributes.ItemAttributeName = txtName.Text
+        SIAttributes.Description = txtDesc.Text
+        SIAttributes.Remarks = txtRemarks.Text
+        SIAttributes.Save()
+        Return True
     End Function
     Private Function InternalSaveAs(ByVal newName As String) As Boolean
 
@@ -590,13 +595,13 @@ Partial Public Class frmStockItemAttributes
 
     'Base CRUD
     Public Function Save() As Boolean Implements IDataEntry.Save
-
+        Return InternalSave()
     End Function
     Public Function SaveAs() As Boolean Implements IDataEntry.SaveAs
 
     End Function
     Public Sub CreateNew() Implements IDataEntry.CreateNew
-
+        SIAttributes = New ItemAttributeView().CreateStockItemAttribute()
     End Sub
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
 

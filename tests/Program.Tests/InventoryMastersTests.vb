@@ -128,4 +128,22 @@ Public Class InventoryMastersTests
             main.Dispose()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub StockItemAttributesScreenSavesANewTemplate()
+        Dim main As MDIMain = MDIMain.DefInstance
+        Dim shown As New List(Of String)
+        Try
+            main.Show()
+            Dim screen As Form = Open(main, WID.Masters.Inventory.ItemAttributes, shown)
+            Press(screen, Keys.Alt Or Keys.C)
+            CType(Field(screen, "txtName"), Control).Text = "Shirt Sizes"
+            CType(Field(screen, "txtDesc"), Control).Text = "Sizes and colours of shirts"
+            Press(screen, Keys.Control Or Keys.A)
+            Assert.Equal(1, db.Query("HomeCo", "SELECT ItemAttributeID FROM ItemAttribute WHERE Name = 'Shirt Sizes' AND Description = 'Sizes and colours of shirts'").Rows.Count)
+        Finally
+            main.Hide()
+            main.Dispose()
+        End Try
+    End Sub
 End Class

@@ -1048,3 +1048,12 @@ ALTER TABLE tblStockItem ADD Description nvarchar(255) NULL
 GO
 ALTER TABLE tblStockItem ADD Remarks nvarchar(255) NULL
 GO
+
+-- 013 set s6attr (M5 item attribute templates, frmStockItemAttributes): a template's name, description and remarks.
+CREATE TABLE ItemAttribute (
+    ItemAttributeID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Name nvarchar(255) NULL,
+    Description nvarchar(255) NULL,
+    Remarks nvarchar(255) NULL
+)
+GO
