@@ -1175,5 +1175,13 @@ CREATE TABLE MACHINE_DEFINITION (
     MAINTENANCE_FIXED_OH_PERCENTAGE bit NULL,
     MAINTENANCE_VARIABLE_OH_AMOUNT bit NULL,
     MAINTENANCE_VARIABLE_OH_PERCENTAGE bit NULL
+GO
+
+-- 013 set s6attr (M5 item attribute templates, frmStockItemAttributes): a template's name, description and remarks.
+CREATE TABLE ItemAttribute (
+    ItemAttributeID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Name nvarchar(255) NULL,
+    Description nvarchar(255) NULL,
+    Remarks nvarchar(255) NULL
 )
 GO
