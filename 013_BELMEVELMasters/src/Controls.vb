@@ -9,6 +9,11 @@ Partial Public Class frmDeducteeType
     Implements IDataEntry, Utility.IWindowID
 
     Private dtCollecteeType As DataTable
+
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
     ''' <summary>
     ''' Private to this form; the other two forms each declare their own HeaderRow with the same
     ''' value of 1, so changing one leaves the others as they are.
@@ -84,6 +89,11 @@ Partial Public Class frmFBTAssessee
     Implements IDataEntry, Utility.IWindowID
 
     Private dtAssesseeType As DataTable
+
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
     Private Const HeaderRow As Integer = 1
     ''' <summary>
     ''' Same layout as the deductee-type grid except that column 2 holds RateOfFBT instead of
@@ -155,6 +165,11 @@ Partial Public Class frmFBTCategory
     Implements IDataEntry, Utility.IWindowID
 
     Private dtFBTCategory As DataTable
+
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
     Private Const HeaderRow As Integer = 1
     ''' <summary>
     ''' Here ApplicableFrom is column 2, not 1 as in the other two forms, because

@@ -13,7 +13,7 @@ Public Class Manufacturer
 
     Public Sub New(ByVal _view As ManufacturerView, ByVal row As DataRow)
 
-        MyBase.New(_view)
+        MyBase.New(_view, row)
 
     End Sub
 
@@ -24,7 +24,7 @@ Public Class Manufacturer
     End Sub
     Public Sub New()
 
-        MyBase.New(Nothing)
+        MyBase.New(New ManufacturerView())
 
     End Sub
 
@@ -34,14 +34,14 @@ Public Class Manufacturer
 
     Public ReadOnly Property View() As IManufacturerView Implements IManufacturer.View
         Get
-            Return Nothing
+            Return CType(m_view, IManufacturerView)
 
         End Get
     End Property
 
     Public ReadOnly Property RemoteID() As String Implements IBaseEntity.RemoteID, IManufacturer.RemoteID
         Get
-
+            Return CStr(GetColumnValue("RemoteID", ""))
 
         End Get
     End Property
@@ -60,19 +60,19 @@ Public Class Manufacturer
 
     Public Property Name() As String Implements IManufacturer.Name
         Get
-
+            Return CStr(GetColumnValue("Name", ""))
         End Get
         Set(ByVal Value As String)
-
+            SetColumnValue("Name", Value)
         End Set
     End Property
 
     Public Property Description() As String Implements IManufacturer.Description
         Get
-
+            Return CStr(GetColumnValue("Description", ""))
         End Get
         Set(ByVal Value As String)
-
+            SetColumnValue("Description", Value)
         End Set
     End Property
 
@@ -131,17 +131,19 @@ Public Class Manufacturer
 
 
     Private Function InternalIsValid() As Boolean
-
+        Return Name.Trim <> ""
 
     End Function
 
     Private Function InternalSave() As Boolean
-
+        If Not IsValid() Then Throw New ApplicationException("The manufacturer needs a name.")
+        m_view.UpdateBaseView(Me)
+        Return True
 
     End Function
 
     Protected Overrides Function GetView() As IBaseView
-
+        Return m_view
 
     End Function
 

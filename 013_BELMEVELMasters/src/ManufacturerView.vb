@@ -8,11 +8,11 @@ Public Class ManufacturerView
 #Region " Constructors "
 
     ''' <summary>
-    ''' Always passes Nothing for both base arguments, so this view starts with no filter.
+    ''' The company's manufacturers (tblManufacturer, key ID); bLoadAllData loads them at once.
     ''' </summary>
     Public Sub New(ByVal bLoadAllData As Boolean)
 
-        MyBase.New(Nothing, Nothing)
+        MyBase.New("tblManufacturer", "ID", bLoadAllData)
 
 
     End Sub
@@ -24,8 +24,8 @@ Public Class ManufacturerView
     End Sub
     Public Sub New(ByVal sFilter As String)
 
-        ' sFilter is passed on as the base view's first argument.
-        MyBase.New(sFilter, Nothing)
+        ' sFilter limits the view to the manufacturers it selects.
+        MyBase.New("tblManufacturer", "ID", sFilter)
 
 
     End Sub
@@ -44,7 +44,7 @@ Public Class ManufacturerView
 
     End Function
     Public Overrides Function GetByPrimaryKey(ByVal ID As Integer) As IBaseEntity
-
+        Return BaseGetByPrimaryKey(ID)
 
 
     End Function
@@ -66,7 +66,7 @@ Public Class ManufacturerView
 #Region " Protected Properties And Methods "
 
     Protected Overrides Function GetEntityFromDataRow(ByVal row As System.Data.DataRow) As IBaseEntity
-
+        Return New Manufacturer(Me, row)
 
     End Function
 

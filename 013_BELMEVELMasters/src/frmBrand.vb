@@ -13,6 +13,11 @@ Partial Public Class frmBrand
 
     Private brand As IBrand
 
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
 #Region "Grid FillCombo"
     Private Sub FillUnderView()
 
@@ -24,7 +29,7 @@ Partial Public Class frmBrand
 
 #Region "Form Load Methods"
     Private Sub frmBrand_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-
+        brand = New Brand
     End Sub
 #End Region
 
@@ -48,7 +53,8 @@ Partial Public Class frmBrand
 #End Region
 
     Private Sub IDataEntry_CancelEntry() Implements IDataEntry.CancelEntry
-
+        txtBrand.Text = ""
+        txtDescription.Text = ""
     End Sub
 
     Private Sub IDataEntry_PrintDirect() Implements IDataEntry.PrintDirect
@@ -61,29 +67,56 @@ Partial Public Class frmBrand
 #Region "DataEntry Save/Create/Delete/Synchronize"
 
     Public Sub CreateNew() Implements IDataEntry.CreateNew
-
+        txtBrand.Text = ""
+        txtDescription.Text = ""
+        txtBrand.Focus()
+        brand = New Brand
+        Me.Id = ""
     End Sub
 
 
 #Region "Master Save/SaveAS"
 
     Private Function InternalSave() As Boolean
-
-        Return False
+        Try
+            If Len(Trim(txtBrand.Text)) = 0 Then Throw New ApplicationException(ErrorHandler.CleanString(UI_REQUIREDTYPE))
+            If brand Is Nothing Then brand = New Brand
+            brand.Name = txtBrand.Text
+            brand.Description = txtDescription.Text
+            brand.Save()
+            Me.Id = brand.PrimaryKey
+            LastSavedRecordID = brand.PrimaryKey
+        Catch exc As ApplicationException
+            MsgBox(exc.Message)
+            Return False
+        Catch
+            MsgBox(ErrorHandler.CleanString(ERR_SAVE))
+            Return False
+        End Try
+        Return True
     End Function
     Private Function InternalSaveAs(ByVal newName As String) As Boolean
-
-        Return False
+        Try
+            If brand Is Nothing Then brand = New Brand
+            brand.Description = txtDescription.Text
+            brand.SaveAs(newName)
+            Me.Id = brand.PrimaryKey
+            txtBrand.Text = brand.Name
+        Catch
+            MsgBox(ErrorHandler.CleanString(ERR_SAVE))
+            Return False
+        End Try
+        Return True
     End Function
 
     Public Function Save() As Boolean Implements IDataEntry.Save
-
-        Return False
+        Return InternalSave()
     End Function
 
     Public Function SaveAs() As Boolean Implements IDataEntry.SaveAs
-
-        Return False
+        Dim newName As String = GetNewName()
+        If newName = "" Then Return False
+        Return InternalSaveAs(newName)
     End Function
 
 #End Region
@@ -94,7 +127,12 @@ Partial Public Class frmBrand
     End Sub
 
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
-
+        If brand Is Nothing OrElse brand.PrimaryKey = 0 Then Exit Sub
+        Try
+            brand.Delete()
+        Catch
+            MsgBox(ErrorHandler.CleanString(UI_CANT_DEL))
+        End Try
     End Sub
 
 #End Region

@@ -22,6 +22,7 @@ Partial Public Class frmNatureOfGoods
 
     Public Sub New()
         MyBase.New()
+        InitializeComponent()
     End Sub
 
 #Region "IWindowId Implementation"

@@ -22,6 +22,7 @@ Partial Public Class frmNatureOfPayments
 
 	Public Sub New()
 		MyBase.New()
+		InitializeComponent()
 	End Sub
 
 #Region "IWindowId Implementation"

@@ -24,6 +24,7 @@ Partial Public Class frmServiceCategory
 
     Public Sub New()
         MyBase.New()
+        InitializeComponent()
     End Sub
 
 #Region "IWindowId Implementation"

@@ -1048,3 +1048,14 @@ ALTER TABLE tblStockItem ADD Description nvarchar(255) NULL
 GO
 ALTER TABLE tblStockItem ADD Remarks nvarchar(255) NULL
 GO
+
+-- ===================================================================================
+-- 013 small masters (set M12/M13): brands' and manufacturers' descriptions (013 Brand,
+-- Manufacturer: frmBrand, frmManufacturer save name, description and alias).
+-- ===================================================================================
+ALTER TABLE tblBrand ADD Description nvarchar(255) NULL
+GO
+ALTER TABLE tblManufacturer ADD Description nvarchar(255) NULL
+GO
+ALTER TABLE tblManufacturer ADD AliasName nvarchar(255) NULL
+GO
