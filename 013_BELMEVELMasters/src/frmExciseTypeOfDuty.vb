@@ -85,6 +85,7 @@ Public Class frmExciseTypeOfDuty
         txtExciseTypeOfDuty.Focus()
         ' An empty Id marks the form as holding a new, unsaved record.
         Me.Id = ""
+        etod = New ExciseTypeOfDuty
     End Sub
 
     ''' <summary>

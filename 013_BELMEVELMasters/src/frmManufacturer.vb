@@ -10,7 +10,7 @@ Public Class frmManufacturer
     Implements IMultiUserSecurity
 
     ''' <summary>
-    ''' Created on Load. Save, SaveAs and DeleteEntry create it again if it is still Nothing.
+    ''' Created on Load and by CreateNew. Save, SaveAs and DeleteEntry create it again if it is still Nothing.
     ''' </summary>
     Dim manufacturer As IManufacturer
 
@@ -78,6 +78,7 @@ Public Class frmManufacturer
         txtManufacturer.Focus()
         ' An empty Id marks the form as holding a new, unsaved record.
         Me.Id = ""
+        manufacturer = New Manufacturer
     End Sub
 
     ''' <summary>

@@ -1,0 +1,116 @@
+Imports System.Reflection
+Imports BELMEVEL
+Imports BELMEVEL.UI
+
+''' <summary>
+''' The small inventory masters (013 frmBrand, frmManufacturer, frmExciseTypeOfDuty, frmTender) and
+''' the statutory masters (frmNatureOfGoods, frmNatureOfPayments, frmServiceCategory,
+''' frmDeducteeType, frmFBTAssessee, frmFBTCategory) on the company database HomeCo.
+''' </summary>
+<Collection("Company")>
+Public Class SmallMastersTests
+    Private ReadOnly db As CompanyDatabaseFixture
+
+    Public Sub New(ByVal fixture As CompanyDatabaseFixture)
+        db = fixture
+    End Sub
+
+    Private Shared Sub Press(ByVal f As Form, ByVal keys As Keys)
+        f.GetType().GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {New Message, keys})
+    End Sub
+
+    Private Shared Function Box(ByVal f As Form, ByVal name As String) As Control
+        Return f.Controls.Find(name, True).Single()
+    End Function
+
+    ''' <summary>
+    ''' Opens the master of window sWID, creates a record (Alt+C, name and description, Ctrl+A),
+    ''' alters its description (Ctrl+A), deletes it (Alt+D, every question answered Yes) and
+    ''' creates a second one; checks table's rows at each step.
+    ''' </summary>
+    Private Sub CreateAlterDelete(ByVal sWID As String, ByVal formName As String, ByVal nameBox As String, ByVal table As String)
+        Dim main As MDIMain = MDIMain.DefInstance
+        Dim rows As Func(Of String, String, Integer) = Function(n, d) db.Query("HomeCo", "SELECT ID FROM " & table & " WHERE Name = '" & n & "' AND Description = '" & d & "'").Rows.Count
+        Try
+            main.Show()
+            Application.DoEvents()
+            Call New BELMEVEL.Masters.MasterFactory().Show(sWID)
+            Dim f As Form = main.MdiChildren.Single(Function(x) x.GetType().Name = formName)
+
+            Press(f, Keys.Alt Or Keys.C)
+            Box(f, nameBox).Text = "First " & formName
+            Box(f, "txtDescription").Text = "new"
+            Press(f, Keys.Control Or Keys.A)
+            Assert.Equal(1, rows("First " & formName, "new"))
+
+            Box(f, "txtDescription").Text = "altered"
+            Press(f, Keys.Control Or Keys.A)
+            Assert.Equal(0, rows("First " & formName, "new"))
+            Assert.Equal(1, rows("First " & formName, "altered"))
+
+            Dim t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   Dim q As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
+                                   If q IsNot Nothing Then q.DialogResult = DialogResult.Yes
+                               End Sub
+            t.Start()
+            Press(f, Keys.Alt Or Keys.D)
+            t.Dispose()
+            Assert.Equal(0, db.Query("HomeCo", "SELECT ID FROM " & table & " WHERE Name = 'First " & formName & "'").Rows.Count)
+
+            Box(f, nameBox).Text = "Second " & formName
+            Box(f, "txtDescription").Text = "new"
+            Press(f, Keys.Control Or Keys.A)
+            Assert.Equal(1, rows("Second " & formName, "new"))
+        Finally
+            main.Hide()
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub BrandScreenCreatesAltersAndDeletesABrand()
+        CreateAlterDelete(WID.Masters.Inventory.Brand, "frmBrand", "txtBrand", "tblBrand")
+    End Sub
+
+    <Fact>
+    Public Sub ManufacturerScreenCreatesAltersAndDeletesAManufacturer()
+        CreateAlterDelete(WID.Masters.Inventory.Manufacturer, "frmManufacturer", "txtManufacturer", "tblManufacturer")
+    End Sub
+
+    <Fact>
+    Public Sub ExciseTypeOfDutyScreenCreatesAltersAndDeletesATypeOfDuty()
+        CreateAlterDelete(WID.Masters.Inventory.ExciseTypeOfDuty, "frmExciseTypeOfDuty", "txtExciseTypeOfDuty", "tblExciseTypeOfDuty")
+    End Sub
+
+    ''' <summary>The tender and statutory masters show their name box, labelled, and their other fields.</summary>
+    <Fact>
+    Public Sub TenderAndStatutoryMastersShowTheirFieldsLabelled()
+        Dim screens As New Dictionary(Of String, String()) From {
+            {WID.Masters.POS.Tender, {"txtName", "cboLedger", "cboCurrency", "cboFormat", "chkIsActive", "txtValidationMask"}},
+            {WID.Masters.Statutory.TCSNatureOfGoods, {"txtName", "txtSection", "txtPaymentCode", "grd"}},
+            {WID.Masters.Statutory.TDSNatureOfPymts, {"txtName", "txtSection", "txtPaymentCode", "grd"}},
+            {WID.Masters.Statutory.ServiceCategory, {"txtName", "txtCode", "txtCategoryCode", "txtAccountingCode", "grd"}},
+            {WID.Masters.Statutory.DeducteeTypes, {"txtName", "txtResidentialStatus", "txtDeducteeStatus", "grd"}},
+            {WID.Masters.Statutory.FBTAssesseeType, {"txtName", "txtResidentialStatus", "txtCollecteeStatus", "grd"}},
+            {WID.Masters.Statutory.FBTCategory, {"txtName", "txtSection", "txtPaymentCode", "grd"}}}
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            main.Show()
+            Application.DoEvents()
+            For Each screen As KeyValuePair(Of String, String()) In screens
+                Call New BELMEVEL.Masters.MasterFactory().Show(screen.Key)
+                Application.DoEvents()
+                Dim f As Form = main.ActiveMdiChild
+                Assert.True(f.Controls.Find("lblName", True).Any(Function(c) c.Visible AndAlso c.Text = "Name"), f.Name)
+                For Each field As String In screen.Value
+                    Assert.True(f.Controls.Find(field, True).Any(Function(c) c.Visible AndAlso c.Width > 0 AndAlso c.Height > 0), f.Name & "." & field)
+                Next
+                f.Close()
+            Next
+        Finally
+            main.Hide()
+            main.Dispose()
+        End Try
+    End Sub
+End Class
