@@ -84,6 +84,7 @@ Partial Class frmTender
         Me.chkIsActive.Name = "chkIsActive"
         Me.chkIsActive.Text = "Is Active"
         Me.chkIsActive.AutoSize = True
+        Me.chkIsActive.Checked = True
         Me.chkIsActive.TabIndex = 4
         '
         'gbValidationFormat

@@ -3,7 +3,7 @@ Public Class frmTender
     Implements IDataEntry, IWindowID
 
 #Region "Variables"
-    Private tender As BELMEVEL.ITender
+    Private tender As Tender
 #End Region
 
 #Region "Fill Methods"
@@ -14,18 +14,29 @@ Public Class frmTender
     End Sub
 
     Private Sub FillPeriodType()
+        cboFormat.DataSource = [Enum].GetValues(GetType(eAdditionalDetailType))
     End Sub
 
     Private Sub FillLedger()
+        cboLedger.DisplayMember = "Name"
+        cboLedger.ValueMember = "ID"
+        cboLedger.DataSource = ConWin.GetDataTable("SELECT ID, Name FROM LEDGER ORDER BY Name")
     End Sub
 
     Private Sub FillCurrency()
+        cboCurrency.DisplayMember = "Currency_Name"
+        cboCurrency.ValueMember = "Currency_ID"
+        cboCurrency.DataSource = ConWin.GetDataTable("SELECT Currency_ID, Currency_Name FROM tblCurrency ORDER BY Currency_Name")
     End Sub
 #End Region
 
 #Region "FormControlEvents"
 
-    Private Sub frmTender_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub frmTender_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        FillLedger()
+        FillCurrency()
+        FillPeriodType()
+        tender = New Tender
     End Sub
 
     ''' <summary>
@@ -48,6 +59,11 @@ Public Class frmTender
     ''' IDataEntry reference.
     ''' </summary>
     Private Sub CancelEntry() Implements IDataEntry.CancelEntry
+        txtName.Text = ""
+        cboLedger.SelectedIndex = -1
+        cboCurrency.SelectedIndex = -1
+        chkIsActive.Checked = True
+        txtValidationMask.Text = ""
     End Sub
 
     Private Sub PrintDirect() Implements IDataEntry.PrintDirect
@@ -61,24 +77,62 @@ Public Class frmTender
     ''' this version. The same applies to Save below.
     ''' </summary>
     Public Overloads Sub CreateNew() Implements IDataEntry.CreateNew
+        CancelEntry()
+        tender = New Tender
+        Me.ID = ""
+        txtName.Focus()
     End Sub
 
     Private Function InternalSave() As Boolean
+        Try
+            If Len(Trim(txtName.Text)) = 0 Then Throw New ApplicationException(ErrorHandler.CleanString(UI_REQUIREDTYPE))
+            If tender Is Nothing Then tender = New Tender
+            tender.TenderName = txtName.Text
+            tender.LedgerID = If(cboLedger.SelectedValue Is Nothing, 0, CInt(cboLedger.SelectedValue))
+            tender.CurrencyID = If(cboCurrency.SelectedValue Is Nothing, 0, CInt(cboCurrency.SelectedValue))
+            If cboFormat.SelectedItem IsNot Nothing Then tender.AdditionalDetailType = CType(cboFormat.SelectedItem, eAdditionalDetailType)
+            tender.IsInActive = Not chkIsActive.Checked
+            tender.ValidationMask = txtValidationMask.Text
+            tender.Save()
+            Me.ID = tender.PrimaryKey
+            LastSavedRecordID = tender.PrimaryKey
+        Catch exc As ApplicationException
+            MsgBox(exc.Message)
+            Return False
+        Catch
+            MsgBox(ErrorHandler.CleanString(ERR_SAVE))
+            Return False
+        End Try
+        Return True
     End Function
 
     Private Function InternalSaveAs(ByVal newName As String) As Boolean
+        If newName = "" Then Return False
+        If tender Is Nothing Then tender = New Tender
+        tender.SaveAs(newName)
+        Me.ID = tender.PrimaryKey
+        txtName.Text = tender.TenderName
+        Return True
     End Function
 
     Public Overloads Function Save() As Boolean Implements IDataEntry.Save
+        Return InternalSave()
     End Function
 
     Public Function SaveAs() As Boolean Implements IDataEntry.SaveAs
+        Return InternalSaveAs(GetNewName())
     End Function
 
     Private Sub SynchronizeData() Implements IDataEntry.SynchronizeData
     End Sub
 
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
+        If tender Is Nothing OrElse tender.PrimaryKey = 0 Then Exit Sub
+        Try
+            tender.Delete()
+        Catch
+            MsgBox(ErrorHandler.CleanString(UI_CANT_DEL))
+        End Try
     End Sub
 
     Protected Overrides Sub AfterMasterSave2(ByVal e As BELMEVEL.MasterSaveEventArgs)

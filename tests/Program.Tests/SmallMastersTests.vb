@@ -83,11 +83,51 @@ Public Class SmallMastersTests
         CreateAlterDelete(WID.Masters.Inventory.ExciseTypeOfDuty, "frmExciseTypeOfDuty", "txtExciseTypeOfDuty", "tblExciseTypeOfDuty")
     End Sub
 
-    ''' <summary>The tender and statutory masters show their name box, labelled, and their other fields.</summary>
+    ''' <summary>A tender paid into a ledger is created, altered (no longer in use) and deleted.</summary>
     <Fact>
-    Public Sub TenderAndStatutoryMastersShowTheirFieldsLabelled()
+    Public Sub TenderScreenCreatesAltersAndDeletesATender()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Card Bank')")
+        Dim ledgerID As Integer = CInt(db.Query("HomeCo", "SELECT ID FROM LEDGER WHERE Name = 'Card Bank'").Rows(0)(0))
+        Dim main As MDIMain = MDIMain.DefInstance
+        Dim tender As Func(Of String, DataRowCollection) = Function(cols) db.Query("HomeCo", "SELECT " & cols & " FROM tblTender WHERE Name = 'Card'").Rows
+        Try
+            main.Show()
+            Application.DoEvents()
+            Call New BELMEVEL.Masters.MasterFactory().Show(WID.Masters.POS.Tender)
+            Dim f As Form = main.MdiChildren.Single(Function(x) x.GetType().Name = "frmTender")
+
+            Press(f, Keys.Alt Or Keys.C)
+            f.Controls.Find("txtName", True).Single(Function(c) c.Visible).Text = "Card"
+            Dim ledger As ComboBox = CType(Box(f, "cboLedger"), ComboBox)
+            ledger.SelectedIndex = ledger.FindStringExact("Card Bank")
+            Press(f, Keys.Control Or Keys.A)
+            Assert.Equal(ledgerID, CInt(tender("LedgerID, IsInActive")(0)("LedgerID")))
+            Assert.False(CBool(tender("IsInActive")(0)(0)))
+
+            CType(Box(f, "chkIsActive"), CheckBox).Checked = False
+            Press(f, Keys.Control Or Keys.A)
+            Assert.Equal(1, tender("IsInActive").Count)
+            Assert.True(CBool(tender("IsInActive")(0)(0)))
+
+            Dim t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   Dim q As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
+                                   If q IsNot Nothing Then q.DialogResult = DialogResult.Yes
+                               End Sub
+            t.Start()
+            Press(f, Keys.Alt Or Keys.D)
+            t.Dispose()
+            Assert.Equal(0, tender("ID").Count)
+        Finally
+            main.Hide()
+            main.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>The statutory masters show their name box, labelled, and their other fields.</summary>
+    <Fact>
+    Public Sub StatutoryMastersShowTheirFieldsLabelled()
         Dim screens As New Dictionary(Of String, String()) From {
-            {WID.Masters.POS.Tender, {"txtName", "cboLedger", "cboCurrency", "cboFormat", "chkIsActive", "txtValidationMask"}},
             {WID.Masters.Statutory.TCSNatureOfGoods, {"txtName", "txtSection", "txtPaymentCode", "grd"}},
             {WID.Masters.Statutory.TDSNatureOfPymts, {"txtName", "txtSection", "txtPaymentCode", "grd"}},
             {WID.Masters.Statutory.ServiceCategory, {"txtName", "txtCode", "txtCategoryCode", "txtAccountingCode", "grd"}},

@@ -1051,11 +1051,14 @@ GO
 
 -- ===================================================================================
 -- 013 small masters (set M12/M13): brands' and manufacturers' descriptions (013 Brand,
--- Manufacturer: frmBrand, frmManufacturer save name, description and alias).
+-- Manufacturer: frmBrand, frmManufacturer save name, description and alias); tenders (013
+-- Tender, frmTender: name, ledger, currency, kind, order, in use, validation mask).
 -- ===================================================================================
 ALTER TABLE tblBrand ADD Description nvarchar(255) NULL
 GO
 ALTER TABLE tblManufacturer ADD Description nvarchar(255) NULL
 GO
 ALTER TABLE tblManufacturer ADD AliasName nvarchar(255) NULL
+GO
+CREATE TABLE tblTender (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, LedgerID int NULL, CurrencyID int NULL, AdditionalDetailType int NULL, DisplayOrder int NULL, IsInActive bit NULL, ValidationMask nvarchar(255) NULL, RemoteID nvarchar(50) NULL)
 GO
