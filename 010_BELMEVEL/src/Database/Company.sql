@@ -1095,8 +1095,6 @@ GO
 CREATE TABLE tblWarranty (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, Description nvarchar(255) NULL, Period int NULL, PeriodType int NULL)
 GO
 -- Masters the XML export of all masters reads (013 MasterXML through eHierarchy) that no screen keeps elsewhere yet.
-CREATE TABLE tblTender (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, RemoteID nvarchar(50) NULL)
-GO
 CREATE TABLE tblCostCentreClass (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, RemoteID nvarchar(50) NULL)
 GO
 CREATE TABLE tblPriceLevel (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, RemoteID nvarchar(50) NULL)
@@ -1184,4 +1182,18 @@ CREATE TABLE ItemAttribute (
     Description nvarchar(255) NULL,
     Remarks nvarchar(255) NULL
 )
+GO
+
+-- ===================================================================================
+-- 013 small masters (set M12/M13): brands' and manufacturers' descriptions (013 Brand,
+-- Manufacturer: frmBrand, frmManufacturer save name, description and alias); tenders (013
+-- Tender, frmTender: name, ledger, currency, kind, order, in use, validation mask).
+-- ===================================================================================
+ALTER TABLE tblBrand ADD Description nvarchar(255) NULL
+GO
+ALTER TABLE tblManufacturer ADD Description nvarchar(255) NULL
+GO
+ALTER TABLE tblManufacturer ADD AliasName nvarchar(255) NULL
+GO
+CREATE TABLE tblTender (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, LedgerID int NULL, CurrencyID int NULL, AdditionalDetailType int NULL, DisplayOrder int NULL, IsInActive bit NULL, ValidationMask nvarchar(255) NULL, RemoteID nvarchar(50) NULL)
 GO
