@@ -50,6 +50,9 @@ Public Class frmCurrency
     Private NotValid As Boolean
 
     Public Sub New(ByVal ssWID As String)
+        InitializeComponent()
+        sWID = ssWID
+        entityCurrency = New Currency()
     End Sub
 
     ''' <summary>The currency screen opened from a voucher to add a currency.</summary>
@@ -161,6 +164,12 @@ Public Class frmCurrency
     End Sub
 
     Public Sub CreateNew() Implements IDataEntry.CreateNew
+        MyBase.CreateNew()
+        entityCurrency = New Currency()
+        ID = Nothing
+        txtCurrencySymbol.Text = "" : txtFormalName.Text = "" : txtDecimalPlaces.Text = "2" : txtDecimalSymbol.Text = ""
+        ChkInMillions.Checked = False : ChkIsSuffix.Checked = False : ChkHasSpace.Checked = False
+        txtCurrencySymbol.Focus()
     End Sub
 
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
@@ -178,13 +187,29 @@ Public Class frmCurrency
     Private Sub SynchronizeData() Implements IDataEntry.SynchronizeData
     End Sub
 
+    ''' <summary>Writes the screen's currency (symbol, formal name, how amounts are written) to the company.</summary>
     Private Function InternalSave() As Boolean
+        If txtCurrencySymbol.Text.Trim = "" Then txtCurrencySymbol.Focus() : Return False
+        entityCurrency.Name = txtCurrencySymbol.Text.Trim
+        entityCurrency.Symbol = txtCurrencySymbol.Text.Trim
+        entityCurrency.FormalName = txtFormalName.Text.Trim
+        entityCurrency.DecimalPlaces = CInt(Val(txtDecimalPlaces.Text))
+        entityCurrency.InMillions = ChkInMillions.Checked
+        entityCurrency.IsSuffix = ChkIsSuffix.Checked
+        entityCurrency.HasSpace = ChkHasSpace.Checked
+        entityCurrency.DecimalSymbol = txtDecimalSymbol.Text
+        entityCurrency.Save()
+        ID = entityCurrency.PrimaryKey
+        LastSavedRecordID = entityCurrency.PrimaryKey
+        If Modal Then DialogResult = DialogResult.OK
+        Return True
     End Function
 
 	Private Function InternalSaveAs(ByVal newSymbol As String, ByVal newFormalName As String) As Boolean
 	End Function
 
     Public Function Save() As Boolean Implements IDataEntry.Save
+        Return InternalSave()
     End Function
 
     Public Function SaveAs() As Boolean Implements IDataEntry.SaveAs
@@ -288,6 +313,7 @@ Public Class frmCurrency
     End Sub
 
     Public Function GetWindowID() As String Implements TPPIAPI.IWindowID.GetWindowID
+        Return sWID
     End Function
 
 #End Region

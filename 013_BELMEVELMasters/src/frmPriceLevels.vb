@@ -4,17 +4,23 @@ Public Class frmPriceLevels
     Private dtPriceLevelList As DataTable
 
     Public Sub New()
+        InitializeComponent()
     End Sub
 
 #Region " Private Methods "
 
-    Private Sub frmPriceLevels_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmPriceLevels_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        InitalizeGrid()
+        FillGrid()
     End Sub
 
-    Private Sub ButtonOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOK.Click
+        InternalSave()
+        Close()
     End Sub
 
-    Private Sub ButtonCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCancel.Click
+        Close()
     End Sub
 
     ''' <summary>
@@ -40,13 +46,32 @@ Public Class frmPriceLevels
     Private Sub grd_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
     End Sub
 
+    ''' <summary>One column of price level names under a title row, with room for new ones.</summary>
     Private Sub InitalizeGrid()
+        grd.ColCount = 1
+        grd.RowCount = 1
+        grd.SetColWidth(1, 1, 300)
+        grd(0, 1).Text = "Price Level"
     End Sub
 
+    ''' <summary>Lists the company's price levels (PriceList), then 20 empty rows for new ones.</summary>
     Private Sub FillGrid()
+        dtPriceLevelList = New DBMisc().GetDataTableSQL("SELECT ID, Name FROM PriceList ORDER BY ID")
+        grd.RowCount = dtPriceLevelList.Rows.Count + 20
+        For i As Integer = 0 To dtPriceLevelList.Rows.Count - 1
+            grd(i + 1, 1).Text = CStr(dtPriceLevelList.Rows(i)("Name"))
+        Next
     End Sub
 
+    ''' <summary>Adds the names typed in the grid that are no price level yet.</summary>
     Private Sub InternalSave()
+        grd.SaveGrid()
+        For r As Integer = 1 To grd.RowCount
+            Dim name As String = grd(r, 1).Text.Trim
+            If name = "" OrElse dtPriceLevelList.Select("Name = '" & name.Replace("'", "''") & "'").Length > 0 Then Continue For
+            Call New DBMisc().ExecSQLQuery("INSERT INTO PriceList (Name) VALUES (@p0)", name)
+            dtPriceLevelList.Rows.Add(DBNull.Value, name)
+        Next
     End Sub
 
     Private Function ValidateCell(ByRef rowIndex As Integer, ByRef colIndex As Integer, _
