@@ -46,6 +46,7 @@ Public Class MasterFactory
             Case WID.Masters.Accounts.VoucherTypes : Return GetType(frmVoucherType)
             Case WID.Masters.Accounts.Currencies : Return GetType(frmCurrency)
             Case WID.Masters.Accounts.CostCentreClass : Return GetType(frmCostCentreClass)
+            Case WID.Masters.Accounts.Budgets : Return GetType(frmBudgetDetailsNew)
             Case WID.Masters.Accounts.RateOfExchange : Return GetType(frmRateOfExchange)
             Case WID.Masters.Accounts.Project : Return GetType(frmProjects)
             Case WID.Masters.Accounts.ProjectStatus : Return GetType(frmProjectStatus)

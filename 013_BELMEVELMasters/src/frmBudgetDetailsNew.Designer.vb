@@ -18,6 +18,42 @@ Partial Class frmBudgetDetailsNew
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.lblTitle = New System.Windows.Forms.Label
+        Me.lblDateRange = New System.Windows.Forms.Label
+        Me.grdBPD = New GridExtensions.DataEntryGrid
+        Me.SuspendLayout()
+        '
+        'lblTitle
+        '
+        Me.lblTitle.Location = New System.Drawing.Point(8, 8)
+        Me.lblTitle.Name = "lblTitle"
+        Me.lblTitle.Size = New System.Drawing.Size(424, 20)
+        Me.lblTitle.Text = "Budget"
+        '
+        'lblDateRange
+        '
+        Me.lblDateRange.Location = New System.Drawing.Point(8, 30)
+        Me.lblDateRange.Name = "lblDateRange"
+        Me.lblDateRange.Size = New System.Drawing.Size(424, 20)
+        Me.lblDateRange.Text = "Period"
+        '
+        'grdBPD
+        '
+        Me.grdBPD.Anchor = CType(System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
+        Me.grdBPD.Location = New System.Drawing.Point(8, 54)
+        Me.grdBPD.Name = "grdBPD"
+        Me.grdBPD.Size = New System.Drawing.Size(424, 120)
+        Me.grdBPD.TabIndex = 0
+        '
+        'frmBudgetDetailsNew
+        '
+        Me.ClientSize = New System.Drawing.Size(440, 182)
+        Me.Controls.Add(Me.lblTitle)
+        Me.Controls.Add(Me.lblDateRange)
+        Me.Controls.Add(Me.grdBPD)
+        Me.Name = "frmBudgetDetailsNew"
+        Me.Text = "Budget Details"
+        Me.ResumeLayout(False)
     End Sub
 
 End Class

@@ -46,7 +46,28 @@ Partial Public Class frmBudgetDetailsNew
 
     Private HasName As Boolean, HasBudgetCostCentre As Boolean
 
+    Public Sub New()
+        InitializeComponent()
+        InitializeForm(eBudgetType.Ledger)
+    End Sub
+
+    ''' <summary>
+    ''' Sets the grid up for a budget of the type: a title row (what is budgeted, the period
+    ''' amounts, the total) over one row of amounts.
+    ''' </summary>
     Private Sub InitializeForm(ByVal BudgetType As eBudgetType)
+        Me.BudgetType = BudgetType
+        grdBPD.ColCount = ECOL.D
+        grdBPD.RowCount = iStartRow
+        grdBPD(1, ECOL.A).Text = BudgetType.ToString()
+        grdBPD(1, ECOL.B).Text = "Budget"
+        grdBPD(1, ECOL.C).Text = "Revised"
+        grdBPD(1, ECOL.D).Text = "Total"
+    End Sub
+
+    Private Sub frmBudgetDetailsNew_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If BudgetName <> "" Then lblTitle.Text = BudgetName
+        If FromDate <> Date.MinValue Then lblDateRange.Text = FromDate.ToShortDateString() & " - " & ToDate.ToShortDateString()
     End Sub
     Public Sub FillDetails(ByRef BP As BudgetPeriod, ByVal BudgetType As BELMEVEL.Masters.frmBudgetDetailsNew.eBudgetType)
         ' The form is reset only for a new budget (Budget_ID 0) whose subclass matches BudgetType.

@@ -9,6 +9,10 @@ Friend Class frmDiscountScheme
     Inherits BELMEVEL.MasterBaseNew
     Implements IDataEntry, IWindowID
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
 #Region "Declarations"
 
     Private discountScheme As IDiscountScheme

@@ -52,6 +52,7 @@ Partial Friend Class frmPriceList
     Dim dtFilledData As DataTable
 
     Public Sub New()
+        InitializeComponent()
     End Sub
 
 #Region "Private Methods"

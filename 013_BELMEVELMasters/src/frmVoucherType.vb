@@ -1003,7 +1003,13 @@ Public Class frmVoucherType
 
     Private Sub chkUseForPOS_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
-    Private Sub chkUseForPOS_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    ''' <summary>Ticking Use for POS opens the POS details of the voucher type.</summary>
+    Private Sub chkUseForPOS_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkUseForPOS.Click
+        If Not chkUseForPOS.Checked Then Return
+        If entityVoucherType Is Nothing Then entityVoucherType = New VoucherTypes()
+        Using f As New frmPOSDetails(entityVoucherType)
+            f.ShowDialog(Me)
+        End Using
     End Sub
 
     Private Sub chkUseForPOS_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
