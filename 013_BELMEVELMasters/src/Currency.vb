@@ -130,6 +130,7 @@ Public Class Currency
     ''' <summary>Writes the currency to the company (a new one gets its key).</summary>
     Public Overrides Sub Save()
         If Not IsValid() Then Throw New ApplicationException("The currency needs a name.")
+        If GetColumnValue("SortOrder") Is Nothing Then SetColumnValue("SortOrder", 0)
         m_view.UpdateBaseView(Me)
     End Sub
 

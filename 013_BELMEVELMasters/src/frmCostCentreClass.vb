@@ -203,7 +203,8 @@ Public Class frmCostCentreClass
 
 #Region " Form Events "
     Private Sub frmCostCentreClass_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
+        GridLoad()
+        CreateNew()
     End Sub
 
     Private Sub frmCostCentreClass_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
@@ -251,7 +252,23 @@ Public Class frmCostCentreClass
 
 #Region " Interface Implementations "
 
+    ''' <summary>Stores the class under its name (a new class, or the one on screen renamed).</summary>
     Public Function Save() As Boolean Implements IDataEntry.Save
+        Dim name As String = txtCCClassName.Text.Trim
+        If name = "" Then Return False
+        Dim db As New DBMisc
+        Dim other As Object = db.ExecuteQueryReturnField("SELECT " & TABLE_COST_CENTRE_CLASSES_ALIAS & " FROM " & TABLE_COST_CENTRE_CLASSES & " WHERE " & F_COSTCENTRE_CLASS_NAME & " = @p0", name)
+        If other IsNot Nothing AndAlso Not IsDBNull(other) AndAlso CInt(other) <> LastSavedRecordID Then
+            NotifyUser(MSGDuplicateEntry, txtCCClassName, True)
+            Return False
+        End If
+        If ModeCA = eSaveModeType.Alter AndAlso LastSavedRecordID > 0 Then
+            db.ExecSQLQuery("UPDATE " & TABLE_COST_CENTRE_CLASSES & " SET " & F_COSTCENTRE_CLASS_NAME & " = @p0 WHERE " & TABLE_COST_CENTRE_CLASSES_ALIAS & " = @p1", name, LastSavedRecordID)
+        Else
+            LastSavedRecordID = CInt(db.ExecuteQueryReturnField("INSERT INTO " & TABLE_COST_CENTRE_CLASSES & " (" & F_COSTCENTRE_CLASS_NAME & ") VALUES (@p0); SELECT SCOPE_IDENTITY()", name))
+        End If
+        ID = LastSavedRecordID
+        Return True
     End Function
 
     Private Function InternalSaveAs(ByVal newName As String) As Boolean
@@ -265,7 +282,10 @@ Public Class frmCostCentreClass
     End Sub
 
     Public Sub CreateNew() Implements IDataEntry.CreateNew
-
+        MyBase.CreateNew()
+        LastSavedRecordID = 0
+        ID = Nothing
+        ToggleCreateMode(True)
     End Sub
 
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry

@@ -194,6 +194,7 @@ Public Class frmCurrency
         entityCurrency.Symbol = txtCurrencySymbol.Text.Trim
         entityCurrency.FormalName = txtFormalName.Text.Trim
         entityCurrency.DecimalPlaces = CInt(Val(txtDecimalPlaces.Text))
+        entityCurrency.DecimalPlacesForPrintingInWords = entityCurrency.DecimalPlacesForPrintingInWords
         entityCurrency.InMillions = ChkInMillions.Checked
         entityCurrency.IsSuffix = ChkIsSuffix.Checked
         entityCurrency.HasSpace = ChkHasSpace.Checked

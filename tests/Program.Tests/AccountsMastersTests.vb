@@ -1,0 +1,120 @@
+Imports System.Reflection
+Imports BELMEVEL
+Imports BELMEVEL.UI
+
+''' <summary>
+''' The voucher type, currency, cost centre class, budget and price masters (013) on the company
+''' database HomeCo, opened from the masters gallery's factory.
+''' </summary>
+<Collection("Company")>
+Public Class AccountsMastersTests
+    Private ReadOnly db As CompanyDatabaseFixture
+
+    Public Sub New(ByVal fixture As CompanyDatabaseFixture)
+        db = fixture
+    End Sub
+
+    Private Shared Function Field(ByVal f As Form, ByVal name As String) As Control
+        Return CType(f.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly).GetValue(f), Control)
+    End Function
+
+    Private Shared Sub Press(ByVal f As Form, ByVal keys As Keys)
+        f.GetType().GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {New Message, keys})
+    End Sub
+
+    ''' <summary>Opens the master of the window ID in the main window and hands its screen to use.</summary>
+    Private Shared Sub WithMaster(ByVal sWID As String, ByVal use As Action(Of Form))
+        Dim companies As New BELMEVEL.CompanyCollection
+        companies.OpenCompany("HomeCo", True)
+        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            main.Show()
+            Application.DoEvents()
+            Call New BELMEVEL.Masters.MasterFactory().Show(sWID)
+            Dim t As Type = BELMEVEL.Masters.MasterFactory.GetFormType(sWID)
+            use(main.MdiChildren.Single(Function(f) f.GetType() Is t))
+        Finally
+            main.Hide()
+            main.Dispose()
+            Singleton.BELMEVELInstance = Nothing
+            companies.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub VoucherTypeScreenSavesANewVoucherType()
+        WithMaster(WID.Masters.Accounts.VoucherTypes,
+            Sub(f)
+                Press(f, Keys.Alt Or Keys.C)
+                Field(f, "txtName").Text = "Cash Sale"
+                Press(f, Keys.Control Or Keys.A)
+            End Sub)
+        Assert.Equal(1, db.Query("HomeCo", "SELECT VoucherType_Id FROM VoucherType WHERE Name = 'Cash Sale'").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub UseForPOSOpensThePOSDetails()
+        Dim opened As New List(Of String)
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each m As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
+                                   opened.Add(m.GetType().Name & ":" & String.Join(",", m.Controls.Cast(Of Control)().SelectMany(Function(c) c.Controls.Cast(Of Control)()).Select(Function(c) c.Text)))
+                                   m.Close()
+                               Next
+                           End Sub
+        WithMaster(WID.Masters.Accounts.VoucherTypes,
+            Sub(f)
+                t.Start()
+                Dim pos As CheckBox = CType(Field(f, "chkUseForPOS"), CheckBox)
+                pos.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(pos, New Object() {EventArgs.Empty})
+                t.Stop()
+            End Sub)
+        Assert.Contains(opened, Function(s) s.StartsWith("frmPOSDetails:") AndAlso s.Contains("Sales Godown"))
+    End Sub
+
+    <Fact>
+    Public Sub CurrencyScreenSavesACurrency()
+        Dim id As Integer
+        WithMaster(WID.Masters.Accounts.Currencies,
+            Sub(f)
+                Press(f, Keys.Alt Or Keys.C)
+                Field(f, "txtCurrencySymbol").Text = "EUR"
+                Field(f, "txtFormalName").Text = "Euro"
+                Press(f, Keys.Control Or Keys.A)
+                id = CType(f, BELMEVEL.Masters.frmCurrency).CurrencyID
+            End Sub)
+        Dim rows As DataTable = db.Query("HomeCo", "SELECT Currency_ID FROM tblCurrency WHERE Currency_Name = 'EUR' AND sCurrencyName = 'Euro'")
+        Assert.Equal(1, rows.Rows.Count)
+        Assert.Equal(id, CInt(rows.Rows(0)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub CostCentreClassScreenSavesAClass()
+        WithMaster(WID.Masters.Accounts.CostCentreClass,
+            Sub(f)
+                Assert.Equal("Class Name", Field(f, "lblCCClassName").Text)
+                Press(f, Keys.Control Or Keys.A)
+            End Sub)
+        Assert.Equal(1, db.Query("HomeCo", "SELECT CostCentreClassID FROM CostCentreClass WHERE Name = 'Class 1'").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub PriceLevelsDialogAddsAPriceLevel()
+        WithMaster(WID.Masters.Inventory.PriceLevel,
+            Sub(f)
+                Dim grd As GridExtensions.DataEntryGrid = CType(Field(f, "grd"), GridExtensions.DataEntryGrid)
+                Dim free As Integer = Enumerable.Range(1, grd.RowCount).First(Function(r) grd(r, 1).Text = "")
+                grd(free, 1).Text = "Wholesale"
+                CType(Field(f, "ButtonOK"), Button).PerformClick()
+            End Sub)
+        Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM PriceList WHERE Name = 'Wholesale'").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub PriceListDiscountSchemeAndBudgetShowTheirLabelledFields()
+        WithMaster(WID.Masters.Inventory.PriceList, Sub(f) Assert.True(Field(f, "lbl_PriceLevel").Visible AndAlso Field(f, "lbl_PriceLevel").Text = "Price Level" AndAlso Field(f, "cmbPriceLevel").Width > 0))
+        WithMaster(WID.Masters.Inventory.DiscountScheme, Sub(f) Assert.True(Field(f, "lblName").Visible AndAlso Field(f, "lblName").Text = "Name" AndAlso Field(f, "grd").Height > 0))
+        WithMaster(WID.Masters.Accounts.Budgets, Sub(f) Assert.Equal("Total", CType(Field(f, "grdBPD"), GridExtensions.DataEntryGrid)(1, 4).Text))
+    End Sub
+End Class
