@@ -31,7 +31,7 @@ Partial Class frmRateOfExchange
     'pnlGridContainer
     '
     Me.pnlGridContainer.Controls.Add(Me.grd)
-    Me.pnlGridContainer.Location = New System.Drawing.Point(200, 80)
+    Me.pnlGridContainer.Location = New System.Drawing.Point(4, 32)
     Me.pnlGridContainer.Name = "pnlGridContainer"
     Me.pnlGridContainer.Size = New System.Drawing.Size(872, 336)
     Me.pnlGridContainer.TabIndex = 1
@@ -39,7 +39,7 @@ Partial Class frmRateOfExchange
     'grd
     '
     Me.grd.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-    Me.grd.Location = New System.Drawing.Point(48, 56)
+    Me.grd.Location = New System.Drawing.Point(4, 4)
     Me.grd.Name = "grd"
     Me.grd.Size = New System.Drawing.Size(784, 272)
     Me.grd.TabIndex = 18
@@ -48,7 +48,7 @@ Partial Class frmRateOfExchange
     '
     'lblDateOfExchange
     '
-    Me.lblDateOfExchange.Location = New System.Drawing.Point(1040, 39)
+    Me.lblDateOfExchange.Location = New System.Drawing.Point(4, 6)
     Me.lblDateOfExchange.Name = "lblDateOfExchange"
     Me.lblDateOfExchange.Size = New System.Drawing.Size(48, 24)
     Me.lblDateOfExchange.TabIndex = 2
@@ -61,7 +61,7 @@ Partial Class frmRateOfExchange
     Me.DTP_DateOfExchange.Border3DStyle = System.Windows.Forms.Border3DStyle.Flat
     Me.DTP_DateOfExchange.Enabled = False
     Me.DTP_DateOfExchange.EnforceValidation = True
-    Me.DTP_DateOfExchange.Location = New System.Drawing.Point(1088, 39)
+    Me.DTP_DateOfExchange.Location = New System.Drawing.Point(56, 6)
     Me.DTP_DateOfExchange.MaxLength = 10
     Me.DTP_DateOfExchange.Name = "DTP_DateOfExchange"
     Me.DTP_DateOfExchange.OutOfRangeErrorMessage = "The date is out of the accounting period range"
