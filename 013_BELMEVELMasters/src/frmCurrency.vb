@@ -72,7 +72,10 @@ Public Class frmCurrency
         End Get
     End Property
 
-    Private Sub frmCurrencyMaster_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub frmCurrencyMaster_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        IntializeStdRateGrid()
+        IntializeGrid(grdSellingRate)
+        IntializeGrid(grdBuyingRate)
     End Sub
 
 #End Region
@@ -85,9 +88,21 @@ Public Class frmCurrency
     ''' including a WithEvents field, not just this local reference.
     ''' </summary>
     Private Sub IntializeGrid(ByRef GrdName As GridExtensions.DataEntryGrid)
+        GrdName.ColCount = ECOL.Rate
+        GrdName.RowCount = iStartRow + 9
+        GrdName(EROW.Header, ECOL.Date).Text = If(GrdName Is grdSellingRate, "Selling Rate", "Buying Rate")
+        GrdName(EROW.Title, ECOL.Date).Text = "Date"
+        GrdName(EROW.Title, ECOL.LastVoucherRate).Text = "Last Voucher Rate"
+        GrdName(EROW.Title, ECOL.Rate).Text = "Rate"
     End Sub
 
     Private Sub IntializeStdRateGrid()
+        grdStdRate.ColCount = ESTDCOL.Rate
+        grdStdRate.RowCount = iStartRow + 9
+        grdStdRate.SetColWidth(1, 2, 0)
+        grdStdRate(EROW.Header, ESTDCOL.Date).Text = "Standard Rate"
+        grdStdRate(EROW.Title, ESTDCOL.Date).Text = "Date"
+        grdStdRate(EROW.Title, ESTDCOL.Rate).Text = "Rate"
     End Sub
 
     Private Sub Style_AddNewRow(ByVal dRow As Integer, ByVal GrdName As GridExtensions.DataEntryGrid)
@@ -200,6 +215,7 @@ Public Class frmCurrency
         entityCurrency.HasSpace = ChkHasSpace.Checked
         entityCurrency.DecimalSymbol = txtDecimalSymbol.Text
         entityCurrency.Save()
+        MapExchangeRates()
         ID = entityCurrency.PrimaryKey
         LastSavedRecordID = entityCurrency.PrimaryKey
         If Modal Then DialogResult = DialogResult.OK
@@ -286,7 +302,26 @@ Public Class frmCurrency
     Private Sub MapExchangeRatesOld()
     End Sub
 
+    ''' <summary>Stores the dated rates typed in the standard, selling and buying grids for the saved currency.</summary>
     Private Sub MapExchangeRates()
+        For r As Integer = iStartRow To grdStdRate.RowCount
+            If Not IsDate(grdStdRate(r, ESTDCOL.Date).Text) OrElse Not IsNumeric(grdStdRate(r, ESTDCOL.Rate).Text) Then Continue For
+            Dim rate As StandardExchangeRate = CType(entityCurrency.CreateStandardExchangeRateRow(), StandardExchangeRate)
+            rate.ExchangeDate = CDate(grdStdRate(r, ESTDCOL.Date).Text) : rate.Rate = CDec(grdStdRate(r, ESTDCOL.Rate).Text)
+            rate.Save(entityCurrency.PrimaryKey)
+        Next
+        For r As Integer = iStartRow To grdSellingRate.RowCount
+            If Not IsDate(grdSellingRate(r, ECOL.Date).Text) OrElse Not IsNumeric(grdSellingRate(r, ECOL.Rate).Text) Then Continue For
+            Dim rate As SellingExchangeRate = CType(entityCurrency.CreateSellingExchangeRateRow(), SellingExchangeRate)
+            rate.ExchangeDate = CDate(grdSellingRate(r, ECOL.Date).Text) : rate.Rate = CDec(grdSellingRate(r, ECOL.Rate).Text)
+            rate.Save(entityCurrency.PrimaryKey)
+        Next
+        For r As Integer = iStartRow To grdBuyingRate.RowCount
+            If Not IsDate(grdBuyingRate(r, ECOL.Date).Text) OrElse Not IsNumeric(grdBuyingRate(r, ECOL.Rate).Text) Then Continue For
+            Dim rate As BuyingExchangeRate = CType(entityCurrency.CreateBuyingExchangeRateRow(), BuyingExchangeRate)
+            rate.ExchangeDate = CDate(grdBuyingRate(r, ECOL.Date).Text) : rate.Rate = CDec(grdBuyingRate(r, ECOL.Rate).Text)
+            rate.Save(entityCurrency.PrimaryKey)
+        Next
     End Sub
 
 #End Region

@@ -90,6 +90,20 @@ Public Class AccountsMastersTests
     End Sub
 
     <Fact>
+    Public Sub CurrencyScreenSavesItsStandardExchangeRate()
+        WithMaster(WID.Masters.Accounts.Currencies,
+            Sub(f)
+                Press(f, Keys.Alt Or Keys.C)
+                Field(f, "txtCurrencySymbol").Text = "GBP"
+                Dim rates As GridExtensions.DataEntryGrid = CType(Field(f, "grdStdRate"), GridExtensions.DataEntryGrid)
+                rates(3, 3).Text = "2026-12-01"
+                rates(3, 4).Text = "104.25"
+                Press(f, Keys.Control Or Keys.A)
+            End Sub)
+        Assert.Equal(104.25, CDbl(db.Query("HomeCo", "SELECT r.MultiplyRate FROM StandardExchangeRate r, tblCurrency c WHERE r.CurrencyID = c.Currency_ID AND c.Currency_Name = 'GBP'").Rows.Cast(Of DataRow)().Single()(0)))
+    End Sub
+
+    <Fact>
     Public Sub CostCentreClassScreenSavesAClass()
         WithMaster(WID.Masters.Accounts.CostCentreClass,
             Sub(f)
