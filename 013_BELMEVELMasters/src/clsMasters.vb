@@ -35,13 +35,38 @@ Public NotInheritable Class clsMasters
         Dim db As New DBMisc
         Dim name As String = CType(entity, IBaseEntity).Name
         If id > 0 Then
-            Return db.ExecSQLQuery("UPDATE VoucherType SET Name = @p0 WHERE VoucherType_Id = @p1", name, id) > 0
+            If db.ExecSQLQuery("UPDATE VoucherType SET Name = @p0 WHERE VoucherType_Id = @p1", name, id) = 0 Then Return False
+        Else
+            Dim newId As Object = db.ExecuteQueryReturnField("INSERT INTO VoucherType (Name) VALUES (@p0); SELECT SCOPE_IDENTITY()", name)
+            If newId Is Nothing OrElse IsDBNull(newId) Then Return False
+            entity.ItemId = CInt(newId)
+            id = CInt(newId)
         End If
-        Dim newId As Object = db.ExecuteQueryReturnField("INSERT INTO VoucherType (Name) VALUES (@p0); SELECT SCOPE_IDENTITY()", name)
-        If newId Is Nothing OrElse IsDBNull(newId) Then Return False
-        entity.ItemId = CInt(newId)
+        SaveNumbering(db, id, ds)
         Return True
     End Function
+
+    ''' <summary>
+    ''' Replaces the voucher type's prefixes, suffixes and restart numbering with the numbering rows
+    ''' of ds (NumberList: date, number or "prefix"/"suffix", particulars); rows without particulars
+    ''' are skipped.
+    ''' </summary>
+    Private Shared Sub SaveNumbering(ByVal db As DBMisc, ByVal id As Integer, ByVal ds As DataSet)
+        If ds Is Nothing OrElse Not ds.Tables.Contains(NumberList.DBTableName) Then Return
+        For Each table As String In New String() {"VoucherPrefix", "VoucherSuffix", "VoucherRestartNumbering"}
+            db.ExecSQLQuery("DELETE FROM " & table & " WHERE VTypeID = @p0", id)
+        Next
+        For Each row As DataRow In ds.Tables(NumberList.DBTableName).Rows
+            Dim particulars As String = Convert.ToString(row("Particular")).Trim
+            If particulars = "" Then Continue For
+            Dim restartFrom As Object = If(IsDate(row("Date")), CObj(CDate(row("Date"))), DBNull.Value)
+            Select Case Convert.ToString(row("No"))
+                Case "prefix" : db.ExecSQLQuery("INSERT INTO VoucherPrefix (VTypeID, RestartFrom, Particulars) VALUES (@p0, @p1, @p2)", id, restartFrom, particulars)
+                Case "suffix" : db.ExecSQLQuery("INSERT INTO VoucherSuffix (VTypeID, RestartFrom, Particulars) VALUES (@p0, @p1, @p2)", id, restartFrom, particulars)
+                Case Else : db.ExecSQLQuery("INSERT INTO VoucherRestartNumbering (VTypeID, RestartFrom, Particulars, StartingNo) VALUES (@p0, @p1, @p2, @p3)", id, restartFrom, particulars, Convert.ToString(row("No")))
+            End Select
+        Next
+    End Sub
 
     ''' <summary>The folder of the program's data for all users (voucher print templates live under it).</summary>
     Public Shared Function GetCurrentUserProgramData() As String

@@ -378,8 +378,11 @@ Public Class frmVoucherType
 
     End Sub
 
+    ''' <summary>Starts a new voucher type: create mode, no key, an empty name.</summary>
     Public Sub CreateNew() Implements IDataEntry.CreateNew
-
+        MyBase.CreateNew()
+        ID = Nothing
+        txtName.Text = ""
     End Sub
 
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
@@ -445,6 +448,7 @@ Public Class frmVoucherType
         MapVoucherClass()
 
         'Mapped prefix suffixes
+        dsMaster.Tables(NumberList.DBTableName).Clear()
         MapNumberingDetails()
 
         If AllowVoucherClass() Then

@@ -54,6 +54,21 @@ Public Class AccountsMastersTests
     End Sub
 
     <Fact>
+    Public Sub VoucherTypeScreenSavesItsPrefix()
+        WithMaster(WID.Masters.Accounts.VoucherTypes,
+            Sub(f)
+                Press(f, Keys.Alt Or Keys.C)
+                Field(f, "txtName").Text = "Counter Sale"
+                Dim prefix As GridExtensions.DataEntryGrid = CType(Field(f, "grdPrefix"), GridExtensions.DataEntryGrid)
+                prefix.RowCount = 2
+                prefix(1, 4).Text = "CS/"
+                Press(f, Keys.Control Or Keys.A)
+                Press(f, Keys.Control Or Keys.A)
+            End Sub)
+        Assert.Equal(1, db.Query("HomeCo", "SELECT p.PrefixID FROM VoucherPrefix p, VoucherType v WHERE p.VTypeID = v.VoucherType_Id AND v.Name = 'Counter Sale' AND p.Particulars = 'CS/'").Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub UseForPOSOpensThePOSDetails()
         Dim opened As New List(Of String)
         Dim t As New Timer With {.Interval = 200}

@@ -1048,3 +1048,12 @@ ALTER TABLE tblStockItem ADD Description nvarchar(255) NULL
 GO
 ALTER TABLE tblStockItem ADD Remarks nvarchar(255) NULL
 GO
+
+-- s6acct (013 M6-M10): a voucher type's prefixes, suffixes and restart numbering (013 clsMasters.SaveVoucherType;
+-- columns as VoucherPrefixView, VoucherSuffixView and VoucherRestartNumberingView name them).
+CREATE TABLE VoucherPrefix (PrefixID int IDENTITY(1,1) NOT NULL PRIMARY KEY, VTypeID int NULL, RestartFrom datetime NULL, Particulars nvarchar(255) NULL)
+GO
+CREATE TABLE VoucherSuffix (SuffixID int IDENTITY(1,1) NOT NULL PRIMARY KEY, VTypeID int NULL, RestartFrom datetime NULL, Particulars nvarchar(255) NULL)
+GO
+CREATE TABLE VoucherRestartNumbering (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, VTypeID int NULL, RestartFrom datetime NULL, Particulars nvarchar(255) NULL, StartingNo nvarchar(50) NULL)
+GO
