@@ -57,7 +57,9 @@ Partial Friend Class frmPriceList
 
 #Region "Private Methods"
 
-    Private Sub frmPriceList_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub frmPriceList_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        FillPriceLevelCombo()
+        GridLoad()
     End Sub
 
 
@@ -126,16 +128,40 @@ Partial Friend Class frmPriceList
     End Sub
 
 
+    ''' <summary>
+    ''' The price grid: titles on the header rows, then one row per stock item (its key hidden),
+    ''' with the quantity range, rate and discount to enter.
+    ''' </summary>
     Private Sub GridLoad()
+        dtID = GetDataTable("SELECT ID, Name FROM tblStockItem ORDER BY Name")
+        grd.ColCount = ECOL.CostPrice
+        grd.RowCount = iStartRow + dtID.Rows.Count - 1
+        grd.SetColWidth(ECOL.ItemID, ECOL.Extra4, 0)
+        grd.SetColWidth(ECOL.HistoricalRate, ECOL.CostPrice, 0)
+        grd.SetColWidth(ECOL.ItemName, ECOL.ItemName, 250)
+        grd(EROW.MainHeader, ECOL.ItemName).Text = "Price List"
+        Dim titles As String() = {"No.", "Item", "From Qty", "Less Than", "Rate", "Disc %"}
+        For c As Integer = ECOL.SrNo To ECOL.Discount
+            grd(EROW.SubHeader, c).Text = titles(c - ECOL.SrNo)
+        Next
+        For i As Integer = 0 To dtID.Rows.Count - 1
+            Style_ItemNameRow(iStartRow + i, CInt(dtID.Rows(i)("ID")), i + 1, CStr(dtID.Rows(i)("Name") & ""))
+        Next
+        lblItemCount.Text = dtID.Rows.Count & " items"
     End Sub
 
+    ''' <summary>Lists the company's price levels.</summary>
     Private Sub FillPriceLevelCombo()
+        cmbPriceLevel.PopulateFromDataTable(GetDataTable("SELECT ID, Name FROM PriceList ORDER BY Name"), "ID", "Name")
     End Sub
 
     Private Sub FillStockGroup()
     End Sub
 
     Private Sub Style_ItemNameRow(ByVal dRow As Integer, ByVal ID As Integer, ByVal SerialNo As Integer, ByVal sItemName As String)
+        grd(dRow, ECOL.ItemID).Text = CStr(ID)
+        grd(dRow, ECOL.SrNo).Text = CStr(SerialNo)
+        grd(dRow, ECOL.ItemName).Text = sItemName
     End Sub
 
     Private Sub Style_PriceDetailsRow(ByVal dRow As Integer, ByVal iUnitID As Integer, ByVal sUnit As String)
@@ -182,10 +208,26 @@ Partial Friend Class frmPriceList
 
 #Region " IDataEntry Implementations "
 
+    ''' <summary>
+    ''' Stores the price list of the chosen price level from the applicable date: the items given a
+    ''' rate (Price_List, Price_List_Item).
+    ''' </summary>
     Public Function Save() As Boolean Implements IDataEntry.Save
         ' Assigning to the function name sets the return value. It stays False unless it is
         ' reassigned before the function ends.
         Save = False
+        If cmbPriceLevel.Text.Trim = "" Then cmbPriceLevel.Focus() : Exit Function
+        grd.SaveGrid()
+        Dim db As New DBMisc
+        Dim applFrom As Object = If(DTP_ApplFrom.Value = Nothing, CObj(DBNull.Value), CObj(DTP_ApplFrom.Value))
+        Dim listID As Integer = CInt(db.ExecuteQueryReturnField("INSERT INTO Price_List (Name, ApplicableFrom, Date_Modified) VALUES (@p0, @p1, @p2); SELECT SCOPE_IDENTITY()", cmbPriceLevel.Text.Trim, applFrom, Date.Now))
+        For r As Integer = iStartRow To grd.RowCount
+            If Not IsNumeric(grd(r, ECOL.Rate).Text) OrElse Not IsNumeric(grd(r, ECOL.ItemID).Text) Then Continue For
+            db.ExecSQLQuery("INSERT INTO Price_List_Item (Price_List_ID, Item_ID, Description, Unit_Price) VALUES (@p0, @p1, @p2, @p3)", listID, CInt(grd(r, ECOL.ItemID).Text), grd(r, ECOL.ItemName).Text, CDec(grd(r, ECOL.Rate).Text))
+        Next
+        ID = listID
+        LastSavedRecordID = listID
+        Save = True
     End Function
 
 
@@ -202,6 +244,9 @@ Partial Friend Class frmPriceList
     End Sub
 
     Public Sub CreateNew() Implements IDataEntry.CreateNew
+        MyBase.CreateNew()
+        ID = Nothing
+        GridLoad()
     End Sub
 
 
@@ -231,7 +276,7 @@ Partial Friend Class frmPriceList
     ''' returning False passes it on.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyCode As System.Windows.Forms.Keys) As Boolean
-        Return False
+        Return MyBase.ProcessCmdKey(msg, keyCode)
     End Function
 
     Private Sub HasPermissionToSave()

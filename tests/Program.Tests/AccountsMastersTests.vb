@@ -141,6 +141,21 @@ Public Class AccountsMastersTests
     End Sub
 
     <Fact>
+    Public Sub PriceListScreenSavesAnItemsRateForAPriceLevel()
+        db.Execute("HomeCo", "INSERT INTO PriceList (Name) VALUES ('Retail')", "INSERT INTO tblStockItem (Name) VALUES ('Copper Wire')")
+        WithMaster(WID.Masters.Inventory.PriceList,
+            Sub(f)
+                Field(f, "cmbPriceLevel").Text = "Retail"
+                Field(f, "DTP_ApplFrom").Text = "01/12/2026"
+                Dim grd As GridExtensions.DataEntryGrid = CType(Field(f, "grd"), GridExtensions.DataEntryGrid)
+                Dim row As Integer = Enumerable.Range(3, grd.RowCount - 2).Single(Function(r) grd(r, 6).Text = "Copper Wire")
+                grd(row, 9).Text = "12.5"
+                Press(f, Keys.Control Or Keys.A)
+            End Sub)
+        Assert.Equal(12.5, CDbl(db.Query("HomeCo", "SELECT i.Unit_Price FROM Price_List_Item i, Price_List l, tblStockItem s WHERE i.Price_List_ID = l.Price_List_ID AND l.Name = 'Retail' AND i.Item_ID = s.ID AND s.Name = 'Copper Wire'").Rows.Cast(Of DataRow)().Single()(0)))
+    End Sub
+
+    <Fact>
     Public Sub PriceListDiscountSchemeAndBudgetShowTheirLabelledFields()
         WithMaster(WID.Masters.Inventory.PriceList, Sub(f) Assert.True(Field(f, "lbl_PriceLevel").Visible AndAlso Field(f, "lbl_PriceLevel").Text = "Price Level" AndAlso Field(f, "cmbPriceLevel").Width > 0))
         WithMaster(WID.Masters.Inventory.DiscountScheme, Sub(f) Assert.True(Field(f, "lblName").Visible AndAlso Field(f, "lblName").Text = "Name" AndAlso Field(f, "grd").Height > 0))

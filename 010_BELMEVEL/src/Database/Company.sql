@@ -1057,3 +1057,6 @@ CREATE TABLE VoucherSuffix (SuffixID int IDENTITY(1,1) NOT NULL PRIMARY KEY, VTy
 GO
 CREATE TABLE VoucherRestartNumbering (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, VTypeID int NULL, RestartFrom datetime NULL, Particulars nvarchar(255) NULL, StartingNo nvarchar(50) NULL)
 GO
+-- The date a price list applies from (013 frmPriceList).
+ALTER TABLE Price_List ADD ApplicableFrom datetime NULL
+GO
