@@ -90,6 +90,7 @@ Public Class frmCurrency
     Private Sub IntializeGrid(ByRef GrdName As GridExtensions.DataEntryGrid)
         GrdName.ColCount = ECOL.Rate
         GrdName.RowCount = iStartRow + 9
+        GrdName.SetColWidth(ECOL.Extra, ECOL.Extra, 0)
         GrdName(EROW.Header, ECOL.Date).Text = If(GrdName Is grdSellingRate, "Selling Rate", "Buying Rate")
         GrdName(EROW.Title, ECOL.Date).Text = "Date"
         GrdName(EROW.Title, ECOL.LastVoucherRate).Text = "Last Voucher Rate"
