@@ -85,8 +85,18 @@ Friend Class frmDiscountScheme
 #Region "Methods"
 
 
+    ''' <summary>The scheme grid: type of scheme, item, quantity and rate under their titles.</summary>
     Private Sub GridLoad()
-
+        grd.Reset()
+        grd.ColCount = ECOL.Rate
+        grd.RowCount = iStartRow + 9
+        grd.SetColWidth(ECOL.SchemeItemTag, ECOL.SchemeItemTag, 0)
+        grd.SetColWidth(ECOL.TypeOfScheme, ECOL.SchemeItem, 200)
+        grd(EROW.MainTitle, ECOL.TypeOfScheme).Text = "Discount Scheme"
+        grd(EROW.colHeader, ECOL.TypeOfScheme).Text = "Type of Scheme"
+        grd(EROW.colHeader, ECOL.SchemeItem).Text = "Item"
+        grd(EROW.colHeader, ECOL.Quantity).Text = "Quantity"
+        grd(EROW.colHeader, ECOL.Rate).Text = "Rate"
     End Sub
 
     Private Function ValidateSchemeDetails() As Boolean
@@ -161,7 +171,7 @@ Friend Class frmDiscountScheme
     End Function
 
     Private Sub frmDiscountScheme_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
+        GridLoad()
     End Sub
 
     Private Sub FillUnderviewCombo()
@@ -185,9 +195,25 @@ Friend Class frmDiscountScheme
 
 #Region "Save/Save As/Synchronize"
 
+    ''' <summary>
+    ''' Stores the scheme under its name with a detail row for each grid row naming a stock item
+    ''' (type of scheme: rate of discount when the type says so, else free quantity).
+    ''' </summary>
     Public Function Save() As Boolean Implements IDataEntry.Save
-
-        Return False
+        If txtName.Text.Trim = "" Then txtName.Focus() : Return False
+        grd.SaveGrid()
+        Dim db As New DBMisc
+        Dim schemeID As Integer = CInt(db.ExecuteQueryReturnField("INSERT INTO DiscountScheme (Name) VALUES (@p0); SELECT SCOPE_IDENTITY()", txtName.Text.Trim))
+        For r As Integer = iStartRow To grd.RowCount
+            Dim item As Object = db.ExecuteQueryReturnField("SELECT ID FROM tblStockItem WHERE Name = @p0", grd(r, ECOL.SchemeItem).Text.Trim)
+            If item Is Nothing OrElse IsDBNull(item) Then Continue For
+            Dim scheme As eDiscountScheme = If(grd(r, ECOL.TypeOfScheme).Text.StartsWith("Rate", StringComparison.OrdinalIgnoreCase), eDiscountScheme.RateOfDiscount, eDiscountScheme.FreeQuantity)
+            db.ExecSQLQuery("INSERT INTO DiscountSchemeDetail (DiscountSchemeID, TypeOfScheme, SchemeItemID, Quantity, Rate) VALUES (@p0, @p1, @p2, @p3, @p4)", _
+                schemeID, CInt(scheme), CInt(item), CDec(Val(grd(r, ECOL.Quantity).Text)), CDec(Val(grd(r, ECOL.Rate).Text)))
+        Next
+        ID = schemeID
+        LastSavedRecordID = schemeID
+        Return True
     End Function
 
 
@@ -210,7 +236,10 @@ Friend Class frmDiscountScheme
 
     End Sub
     Public Sub CreateNew() Implements IDataEntry.CreateNew
-
+        MyBase.CreateNew()
+        ID = Nothing
+        txtName.Text = ""
+        GridLoad()
     End Sub
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
 

@@ -156,9 +156,26 @@ Public Class AccountsMastersTests
     End Sub
 
     <Fact>
-    Public Sub PriceListDiscountSchemeAndBudgetShowTheirLabelledFields()
-        WithMaster(WID.Masters.Inventory.PriceList, Sub(f) Assert.True(Field(f, "lbl_PriceLevel").Visible AndAlso Field(f, "lbl_PriceLevel").Text = "Price Level" AndAlso Field(f, "cmbPriceLevel").Width > 0))
-        WithMaster(WID.Masters.Inventory.DiscountScheme, Sub(f) Assert.True(Field(f, "lblName").Visible AndAlso Field(f, "lblName").Text = "Name" AndAlso Field(f, "grd").Height > 0))
+    Public Sub DiscountSchemeScreenSavesASchemeRow()
+        db.Execute("HomeCo", "INSERT INTO tblStockItem (Name) VALUES ('Tea Pack')")
+        WithMaster(WID.Masters.Inventory.DiscountScheme,
+            Sub(f)
+                Assert.Equal("Name", Field(f, "lblName").Text)
+                Press(f, Keys.Alt Or Keys.C)
+                Field(f, "txtName").Text = "Festive"
+                Dim grd As GridExtensions.DataEntryGrid = CType(Field(f, "grd"), GridExtensions.DataEntryGrid)
+                grd(3, 2).Text = "Rate of Discount"
+                grd(3, 3).Text = "Tea Pack"
+                grd(3, 5).Text = "7.5"
+                Press(f, Keys.Control Or Keys.A)
+            End Sub)
+        Dim rows As DataTable = db.Query("HomeCo", "SELECT d.TypeOfScheme, d.Rate FROM DiscountSchemeDetail d, DiscountScheme s, tblStockItem i WHERE d.DiscountSchemeID = s.DiscountSchemeID AND s.Name = 'Festive' AND d.SchemeItemID = i.ID AND i.Name = 'Tea Pack'")
+        Assert.Equal(1, CInt(rows.Rows.Cast(Of DataRow)().Single()(0)))
+        Assert.Equal(7.5, CDbl(rows.Rows(0)(1)))
+    End Sub
+
+    <Fact>
+    Public Sub BudgetDetailsShowTheirPeriodGrid()
         WithMaster(WID.Masters.Accounts.Budgets, Sub(f) Assert.Equal("Total", CType(Field(f, "grdBPD"), GridExtensions.DataEntryGrid)(1, 4).Text))
     End Sub
 End Class

@@ -1060,3 +1060,8 @@ GO
 -- The date a price list applies from (013 frmPriceList).
 ALTER TABLE Price_List ADD ApplicableFrom datetime NULL
 GO
+-- Discount schemes and their rows (013 frmDiscountScheme: type of scheme as eDiscountScheme, stock item, quantity, rate).
+CREATE TABLE DiscountScheme (DiscountSchemeID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL)
+GO
+CREATE TABLE DiscountSchemeDetail (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, DiscountSchemeID int NULL, TypeOfScheme int NULL, SchemeItemID int NULL, Quantity decimal(18,4) NULL, Rate decimal(18,4) NULL)
+GO
