@@ -50,6 +50,9 @@ Public Class frmCurrency
     Private NotValid As Boolean
 
     Public Sub New(ByVal ssWID As String)
+        InitializeComponent()
+        sWID = ssWID
+        entityCurrency = New Currency()
     End Sub
 
     ''' <summary>The currency screen opened from a voucher to add a currency.</summary>
@@ -69,7 +72,10 @@ Public Class frmCurrency
         End Get
     End Property
 
-    Private Sub frmCurrencyMaster_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub frmCurrencyMaster_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        IntializeStdRateGrid()
+        IntializeGrid(grdSellingRate)
+        IntializeGrid(grdBuyingRate)
     End Sub
 
 #End Region
@@ -82,9 +88,22 @@ Public Class frmCurrency
     ''' including a WithEvents field, not just this local reference.
     ''' </summary>
     Private Sub IntializeGrid(ByRef GrdName As GridExtensions.DataEntryGrid)
+        GrdName.ColCount = ECOL.Rate
+        GrdName.RowCount = iStartRow + 9
+        GrdName.SetColWidth(ECOL.Extra, ECOL.Extra, 0)
+        GrdName(EROW.Header, ECOL.Date).Text = If(GrdName Is grdSellingRate, "Selling Rate", "Buying Rate")
+        GrdName(EROW.Title, ECOL.Date).Text = "Date"
+        GrdName(EROW.Title, ECOL.LastVoucherRate).Text = "Last Voucher Rate"
+        GrdName(EROW.Title, ECOL.Rate).Text = "Rate"
     End Sub
 
     Private Sub IntializeStdRateGrid()
+        grdStdRate.ColCount = ESTDCOL.Rate
+        grdStdRate.RowCount = iStartRow + 9
+        grdStdRate.SetColWidth(1, 2, 0)
+        grdStdRate(EROW.Header, ESTDCOL.Date).Text = "Standard Rate"
+        grdStdRate(EROW.Title, ESTDCOL.Date).Text = "Date"
+        grdStdRate(EROW.Title, ESTDCOL.Rate).Text = "Rate"
     End Sub
 
     Private Sub Style_AddNewRow(ByVal dRow As Integer, ByVal GrdName As GridExtensions.DataEntryGrid)
@@ -161,6 +180,12 @@ Public Class frmCurrency
     End Sub
 
     Public Sub CreateNew() Implements IDataEntry.CreateNew
+        MyBase.CreateNew()
+        entityCurrency = New Currency()
+        ID = Nothing
+        txtCurrencySymbol.Text = "" : txtFormalName.Text = "" : txtDecimalPlaces.Text = "2" : txtDecimalSymbol.Text = ""
+        ChkInMillions.Checked = False : ChkIsSuffix.Checked = False : ChkHasSpace.Checked = False
+        txtCurrencySymbol.Focus()
     End Sub
 
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
@@ -178,13 +203,31 @@ Public Class frmCurrency
     Private Sub SynchronizeData() Implements IDataEntry.SynchronizeData
     End Sub
 
+    ''' <summary>Writes the screen's currency (symbol, formal name, how amounts are written) to the company.</summary>
     Private Function InternalSave() As Boolean
+        If txtCurrencySymbol.Text.Trim = "" Then txtCurrencySymbol.Focus() : Return False
+        entityCurrency.Name = txtCurrencySymbol.Text.Trim
+        entityCurrency.Symbol = txtCurrencySymbol.Text.Trim
+        entityCurrency.FormalName = txtFormalName.Text.Trim
+        entityCurrency.DecimalPlaces = CInt(Val(txtDecimalPlaces.Text))
+        entityCurrency.DecimalPlacesForPrintingInWords = entityCurrency.DecimalPlacesForPrintingInWords
+        entityCurrency.InMillions = ChkInMillions.Checked
+        entityCurrency.IsSuffix = ChkIsSuffix.Checked
+        entityCurrency.HasSpace = ChkHasSpace.Checked
+        entityCurrency.DecimalSymbol = txtDecimalSymbol.Text
+        entityCurrency.Save()
+        MapExchangeRates()
+        ID = entityCurrency.PrimaryKey
+        LastSavedRecordID = entityCurrency.PrimaryKey
+        If Modal Then DialogResult = DialogResult.OK
+        Return True
     End Function
 
 	Private Function InternalSaveAs(ByVal newSymbol As String, ByVal newFormalName As String) As Boolean
 	End Function
 
     Public Function Save() As Boolean Implements IDataEntry.Save
+        Return InternalSave()
     End Function
 
     Public Function SaveAs() As Boolean Implements IDataEntry.SaveAs
@@ -260,7 +303,26 @@ Public Class frmCurrency
     Private Sub MapExchangeRatesOld()
     End Sub
 
+    ''' <summary>Stores the dated rates typed in the standard, selling and buying grids for the saved currency.</summary>
     Private Sub MapExchangeRates()
+        For r As Integer = iStartRow To grdStdRate.RowCount
+            If Not IsDate(grdStdRate(r, ESTDCOL.Date).Text) OrElse Not IsNumeric(grdStdRate(r, ESTDCOL.Rate).Text) Then Continue For
+            Dim rate As StandardExchangeRate = CType(entityCurrency.CreateStandardExchangeRateRow(), StandardExchangeRate)
+            rate.ExchangeDate = CDate(grdStdRate(r, ESTDCOL.Date).Text) : rate.Rate = CDec(grdStdRate(r, ESTDCOL.Rate).Text)
+            rate.Save(entityCurrency.PrimaryKey)
+        Next
+        For r As Integer = iStartRow To grdSellingRate.RowCount
+            If Not IsDate(grdSellingRate(r, ECOL.Date).Text) OrElse Not IsNumeric(grdSellingRate(r, ECOL.Rate).Text) Then Continue For
+            Dim rate As SellingExchangeRate = CType(entityCurrency.CreateSellingExchangeRateRow(), SellingExchangeRate)
+            rate.ExchangeDate = CDate(grdSellingRate(r, ECOL.Date).Text) : rate.Rate = CDec(grdSellingRate(r, ECOL.Rate).Text)
+            rate.Save(entityCurrency.PrimaryKey)
+        Next
+        For r As Integer = iStartRow To grdBuyingRate.RowCount
+            If Not IsDate(grdBuyingRate(r, ECOL.Date).Text) OrElse Not IsNumeric(grdBuyingRate(r, ECOL.Rate).Text) Then Continue For
+            Dim rate As BuyingExchangeRate = CType(entityCurrency.CreateBuyingExchangeRateRow(), BuyingExchangeRate)
+            rate.ExchangeDate = CDate(grdBuyingRate(r, ECOL.Date).Text) : rate.Rate = CDec(grdBuyingRate(r, ECOL.Rate).Text)
+            rate.Save(entityCurrency.PrimaryKey)
+        Next
     End Sub
 
 #End Region
@@ -288,6 +350,7 @@ Public Class frmCurrency
     End Sub
 
     Public Function GetWindowID() As String Implements TPPIAPI.IWindowID.GetWindowID
+        Return sWID
     End Function
 
 #End Region

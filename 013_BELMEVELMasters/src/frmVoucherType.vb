@@ -378,8 +378,11 @@ Public Class frmVoucherType
 
     End Sub
 
+    ''' <summary>Starts a new voucher type: create mode, no key, an empty name.</summary>
     Public Sub CreateNew() Implements IDataEntry.CreateNew
-
+        MyBase.CreateNew()
+        ID = Nothing
+        txtName.Text = ""
     End Sub
 
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
@@ -445,6 +448,7 @@ Public Class frmVoucherType
         MapVoucherClass()
 
         'Mapped prefix suffixes
+        dsMaster.Tables(NumberList.DBTableName).Clear()
         MapNumberingDetails()
 
         If AllowVoucherClass() Then
@@ -1003,7 +1007,13 @@ Public Class frmVoucherType
 
     Private Sub chkUseForPOS_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
-    Private Sub chkUseForPOS_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    ''' <summary>Ticking Use for POS opens the POS details of the voucher type.</summary>
+    Private Sub chkUseForPOS_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkUseForPOS.Click
+        If Not chkUseForPOS.Checked Then Return
+        If entityVoucherType Is Nothing Then entityVoucherType = New VoucherTypes()
+        Using f As New frmPOSDetails(entityVoucherType)
+            f.ShowDialog(Me)
+        End Using
     End Sub
 
     Private Sub chkUseForPOS_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
