@@ -12,6 +12,14 @@ Friend Class frmPage2
     Private Sub frmPage2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = GetApplicationTitle()
         MyBase.HelpKeyword = MyBase.AttachHelp
+        ' The State code list: the states and their codes shipped beside the program
+        ' (Database\States.xml); the country list: the countries a company is set up for.
+        Dim states As New StateDataset
+        states.ReadXml(System.IO.Path.Combine(System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Database"), "States.xml"))
+        Me.cboStateCode.Properties.DisplayMember = "Name"
+        Me.cboStateCode.Properties.ValueMember = "Code"
+        Me.cboStateCode.Properties.DataSource = states.row
+        Me.cboCountry.Properties.Items.AddRange([Enum].GetNames(GetType(eCountry)))
         ' Any other language keeps the designer's English labels and layout.
         If StringLiteralEditor.Instance.GetString(StringElements.Language).Equals("Spanish") Then
             Me.Label4.Text = "Nombre de las empresa:"
