@@ -263,6 +263,35 @@ Partial Class frmPage4
         '
         Me.TextBoxDivisionAddress.Name = "TextBoxDivisionAddress"
         '
+        ' The designer kept no layout: the excise registration details (CheckBox1) and the
+        ' excise manufacturing details (CheckBox2), each box after its label, two a row.
+        Me.CheckBox1.Text = "Excise registration"
+        Me.CheckBox1.SetBounds(8, 8, 300, 20)
+        Me.Label4.Text = "Code No.:" : Me.Label5.Text = "C. Reg. No.:" : Me.Label6.Text = "Range:" : Me.Label7.Text = "Range name:"
+        Me.AutoLabel2.Text = "Range address:" : Me.Label10.Text = "Division:" : Me.AutoLabel3.Text = "Division name:" : Me.Label18.Text = "Division address:"
+        Me.Label3.Text = "Commissionerate:" : Me.Label11.Text = "Commissionerate code:" : Me.Label14.Text = "Commissionerate address:" : Me.Label8.Text = "Bank name:"
+        Me.Label2.Text = "Branch:" : Me.Label15.Text = "Branch code:" : Me.Label1.Text = "Branch state:"
+        Me.TableLayoutPanel1.SetBounds(8, 32, 600, 270)
+        Me.TableLayoutPanel1.ColumnCount = 4
+        Me.TableLayoutPanel1.Enabled = False
+        Me.TableLayoutPanel1.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label4, Me.TextBoxCodeNo, Me.Label5, Me.TextBoxCRegNo, _
+            Me.Label6, Me.TextBoxRange, Me.Label7, Me.TextBoxRangeName, Me.AutoLabel2, Me.TextBoxRangeAddress, Me.Label10, Me.TextBoxDivision, _
+            Me.AutoLabel3, Me.TextBoxDivisionName, Me.Label18, Me.TextBoxDivisionAddress, Me.Label3, Me.TextBoxCommissionerate, _
+            Me.Label11, Me.TextBoxCommissionerateCode, Me.Label14, Me.TextBoxCommissionerateAddress, Me.Label8, Me.TextBoxBankName, _
+            Me.Label2, Me.TextBoxBranch, Me.Label15, Me.TextBoxBranchCode, Me.Label1, Me.TextBoxBranchState})
+        Me.CheckBox2.Text = "Excise manufacturing"
+        Me.CheckBox2.SetBounds(8, 310, 300, 20)
+        Me.Label16.Text = "PLA No.:" : Me.Label17.Text = "Excise applicable limit:" : Me.Label12.Text = "Authorised signatory:" : Me.Label13.Text = "Signatory's initials:"
+        Me.TLPManufacturing.SetBounds(8, 334, 600, 60)
+        Me.TLPManufacturing.ColumnCount = 4
+        Me.TLPManufacturing.Enabled = False
+        Me.TLPManufacturing.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label16, Me.TextBoxPLANo, Me.Label17, Me.TextBoxExciseApplLimit, _
+            Me.Label12, Me.TextBoxAuthorisedSign, Me.Label13, Me.TextBoxSignInitials})
+        For Each c As System.Windows.Forms.Control In Me.TableLayoutPanel1.Controls.Cast(Of System.Windows.Forms.Control)().Concat(Me.TLPManufacturing.Controls.Cast(Of System.Windows.Forms.Control)())
+            If TypeOf c Is System.Windows.Forms.Label Then c.AutoSize = True Else c.Width = 130
+        Next
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.CheckBox1, Me.TableLayoutPanel1, Me.CheckBox2, Me.TLPManufacturing})
+        '
         'frmPage4
         '
         Me.Name = "frmPage4"

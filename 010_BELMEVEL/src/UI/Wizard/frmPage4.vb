@@ -41,11 +41,11 @@ Namespace UI.Wizard
         End Sub
 
         ''' <summary>
-        ''' Checks the manufacturing fields whether or not CheckBox2 has enabled them, so every box
-        ''' there must be filled to pass.
+        ''' Checks the manufacturing fields when CheckBox2 has enabled them: every box there must be
+        ''' filled to pass.
         ''' </summary>
         Public Overrides Function ValidatePage() As Boolean
-
+            If Not CheckBox2.Checked Then Return True
 
             'Additional Units
             For Each TextBox As Control In TLPManufacturing.Controls
