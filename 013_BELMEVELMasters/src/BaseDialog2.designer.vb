@@ -19,6 +19,16 @@ Partial Class BaseDialog2
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.ButtonOK = New Landevel.UI.XpButton2
+        Me.ButtonCancel = New Landevel.UI.XpButton2
+        Me.ButtonOK.Name = "ButtonOK"
+        Me.ButtonOK.Text = "OK"
+        Me.ButtonOK.Anchor = System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right
+        Me.ButtonCancel.Name = "ButtonCancel"
+        Me.ButtonCancel.Text = "Cancel"
+        Me.ButtonCancel.Anchor = System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right
+        Me.Controls.Add(Me.ButtonOK)
+        Me.Controls.Add(Me.ButtonCancel)
     End Sub
 
 End Class

@@ -54,18 +54,27 @@ Public Class BaseDialog2
 
     Public Sub New()
         MyBase.New()
+        InitializeComponent()
     End Sub
 
     Private Sub BaseDialog_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub ButtonOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOK.Click
+        OnAccept()
     End Sub
 
-    Private Sub ButtonCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCancel.Click
+        DialogResult = DialogResult.Cancel
+        Close()
     End Sub
 
-    Private Sub BaseDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    ''' <summary>Puts OK and Cancel in the dialog's bottom right corner, above its own controls.</summary>
+    Private Sub BaseDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ButtonCancel.Location = New Point(ClientSize.Width - ButtonCancel.Width - 8, ClientSize.Height - ButtonCancel.Height - 8)
+        ButtonOK.Location = New Point(ButtonCancel.Left - ButtonOK.Width - 8, ButtonCancel.Top)
+        ButtonOK.BringToFront()
+        ButtonCancel.BringToFront()
     End Sub
 
     Private Sub BaseDialog_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
@@ -79,7 +88,13 @@ Public Class BaseDialog2
         Return False
     End Function
 
+    ''' <summary>Raises Accept; unless a handler cancels it, the dialog closes with OK.</summary>
     Protected Sub OnAccept()
+        Dim e As New System.ComponentModel.CancelEventArgs
+        RaiseEvent Accept(Me, e)
+        If e.Cancel Then Exit Sub
+        DialogResult = DialogResult.OK
+        Close()
     End Sub
 
     Protected Sub OnCloseUnConditionally()

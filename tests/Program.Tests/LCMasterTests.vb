@@ -86,21 +86,26 @@ Public Class LCMasterTests
             Dim press As MethodInfo = lc.GetType().GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance)
             press.Invoke(lc, New Object() {New Message, Keys.Alt Or Keys.C})
             Field(lc, "txtName").Text = "Import LC 8"
+            Dim accepted As Boolean
             Dim t As New Timer With {.Interval = 200}
             AddHandler t.Tick, Sub()
                                    Dim box As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
                                    If box Is Nothing Then Return
-                                   If box.GetType().Name = "frmLCMaterialReceivingDetails" Then
+                                   If box.GetType().Name = "frmLCMaterialReceivingDetails" AndAlso Not accepted Then
                                        For Each n As String In {"txtGoodsReceivedQty", "txtCurrencyRate", "txtCommInvoiceQty", "txtCommInvoiceValue", "txtCustomInvoiceValue", "txtInsuranceAmount"}
                                            Field(box, n).Text = "120"
                                        Next
                                        Field(box, "txtVesselName").Text = "MV Star"
+                                       CType(box.Controls.Find("ButtonOK", True).Single(), Button).PerformClick()
+                                       accepted = box.DialogResult = DialogResult.OK
+                                       If accepted Then Return
                                    End If
                                    box.Close()
                                End Sub
             t.Start()
             GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Field(lc, "chkMaterialReceivingDetails"), New Object() {EventArgs.Empty})
             t.Dispose()
+            Assert.True(accepted, "the details dialog's OK closes it with OK")
             press.Invoke(lc, New Object() {New Message, Keys.Control Or Keys.A})
             Assert.Equal(1, db.Query("HomeCo", "SELECT iLCMasterId FROM tblLCMaster WHERE LCName = 'Import LC 8' AND VesselName = 'MV Star' AND GoodReceivedQty = 120 AND MaintainMaterialReceivingDetails = 1").Rows.Count)
         Finally
