@@ -65,6 +65,7 @@ Partial Friend Class frmBOM
 #End Region
 
     Public Sub New()
+        InitializeComponent()
     End Sub
 
 #Region "Form Events"

@@ -29,6 +29,7 @@ Partial Friend Class frmDefaultLedgers
     Private Shared m_InitializingDefInstance As Boolean
 
     Public Sub New()
+        InitializeComponent()
     End Sub
 
     Public Shared Property DefInstance() As frmDefaultLedgers

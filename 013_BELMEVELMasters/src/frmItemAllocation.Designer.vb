@@ -57,11 +57,20 @@ Partial Class frmItemAllocation
         'frmItemAllocation
         '
         Me.ClientSize = New System.Drawing.Size(506, 119)
+        '
+        'grd: the godown and batch allocations
+        '
+        Me.grd = New GridExtensions.DataEntryGrid
+        Me.grd.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.grd.Name = "grd"
+        Me.ClientSize = New System.Drawing.Size(506, 260)
+        Me.Controls.Add(Me.grd)
         Me.Controls.Add(Me.Panel2)
         Me.Controls.Add(Me.Panel1)
         Me.Name = "frmItemAllocation"
         Me.Controls.SetChildIndex(Me.Panel1, 0)
         Me.Controls.SetChildIndex(Me.Panel2, 0)
+        Me.Controls.SetChildIndex(Me.grd, 0)
         Me.Panel2.ResumeLayout(False)
         Me.ResumeLayout(False)
 

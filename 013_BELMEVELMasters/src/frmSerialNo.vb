@@ -3,7 +3,7 @@ Friend Class frmSerialNo
 
     Public Sub New()
         MyBase.New()
-
+        InitializeComponent()
     End Sub
 
 #Region "Data"
@@ -103,12 +103,24 @@ Friend Class frmSerialNo
 
     End Sub
 
-    Private Sub AutoGenerateSerialNumbersMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+    Private Sub AutoGenerateSerialNumbersMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AutoGenerateSerialNumbersMenuItem.Click
+        AutoGenerate()
     End Sub
 
+    ''' <summary>
+    ''' Asks for a starting number, an increment and a count, and puts the numbers it makes into the
+    ''' serial number column from the first entry row.
+    ''' </summary>
     Private Sub AutoGenerate()
-
+        Dim f As New frmAutoGenerateSerialNumber(Qty, GetSerialNoCount(iStartRow))
+        f.ShowDialog(Me)
+        Dim numbers() As String = f.GetData()
+        If numbers Is Nothing Then Return
+        If grd.RowCount < iStartRow + numbers.Length - 1 Then grd.RowCount = iStartRow + numbers.Length - 1
+        If grd.ColCount < eCOL.Name Then grd.ColCount = eCOL.Name
+        For i As Integer = 0 To numbers.Length - 1
+            grd(iStartRow + i, eCOL.Name).Text = numbers(i)
+        Next
     End Sub
 
 #End Region

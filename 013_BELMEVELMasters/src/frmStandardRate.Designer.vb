@@ -47,6 +47,20 @@ Partial Class frmStandardRate
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(576, 90)
         Me.Controls.Add(Me.lbl_ItemName)
+        '
+        'grd, grd1: the standard cost and the standard selling price rates
+        '
+        Me.grd = New GridExtensions.DataEntryGrid()
+        Me.grd.Name = "grd"
+        Me.grd.Location = New System.Drawing.Point(24, 48)
+        Me.grd.Size = New System.Drawing.Size(264, 160)
+        Me.grd1 = New GridExtensions.DataEntryGrid()
+        Me.grd1.Name = "grd1"
+        Me.grd1.Location = New System.Drawing.Point(300, 48)
+        Me.grd1.Size = New System.Drawing.Size(264, 160)
+        Me.ClientSize = New System.Drawing.Size(576, 220)
+        Me.Controls.Add(Me.grd)
+        Me.Controls.Add(Me.grd1)
         Me.EnterKeyProcessingMode = BaseDialog2.EnterKeyProcessingModes.OFF
         Me.Name = "frmStandardRate"
         Me.Controls.SetChildIndex(Me.lbl_ItemName, 0)

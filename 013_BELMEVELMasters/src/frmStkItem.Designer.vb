@@ -422,167 +422,674 @@ Partial Class frmStkItem
         Me.txtDummy3 = New Landevel.UI.XpTextBox()
         Me.txtDummy4 = New Landevel.UI.XpTextBox()
         Me.txtDummy5 = New Landevel.UI.XpTextBox()
-        Me.Controls.Add(Me.cmbCostMethod)
-        Me.Controls.Add(Me.grdAlias)
-        Me.Controls.Add(Me.txtWhere)
-        Me.Controls.Add(Me.txtBase)
-        Me.Controls.Add(Me.txtDesc)
-        Me.Controls.Add(Me.chkUseExpBatch)
-        Me.Controls.Add(Me.chkRejectionsAsScrap)
-        Me.Controls.Add(Me.chkPurchaseAsConsumed)
-        Me.Controls.Add(Me.chkSalesAsMfg)
-        Me.Controls.Add(Me.chkNegativeBalance)
-        Me.Controls.Add(Me.chkIgnorePhyDiff)
-        Me.Controls.Add(Me.chkBoM)
-        Me.Controls.Add(Me.chkSetStdRate)
-        Me.Controls.Add(Me.chkExpiryDate)
-        Me.Controls.Add(Me.chkTrackMfgDate)
-        Me.Controls.Add(Me.chkMaintainBatch)
-        Me.Controls.Add(Me.txtRemarks)
-        Me.Controls.Add(Me.chkSpecifyDefaultLedgers)
-        Me.Controls.Add(Me.txtPartNo)
-        Me.Controls.Add(Me.txtName)
-        Me.Controls.Add(Me.lblWhere)
-        Me.Controls.Add(Me.lblAlt)
-        Me.Controls.Add(Me.lblBase)
-        Me.Controls.Add(Me.lblDesc)
-        Me.Controls.Add(Me.lblCostMethod)
-        Me.Controls.Add(Me.lblTariffClass)
-        Me.Controls.Add(Me.lblRateOfDuty)
-        Me.Controls.Add(Me.lblRemarks)
-        Me.Controls.Add(Me.lblUnits)
-        Me.Controls.Add(Me.lblAltUnit)
-        Me.Controls.Add(Me.lblUnder)
-        Me.Controls.Add(Me.lblCategory)
-        Me.Controls.Add(Me.lblAlias)
-        Me.Controls.Add(Me.lblPartNo)
-        Me.Controls.Add(Me.lblName)
-        Me.Controls.Add(Me.txtVat)
-        Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.chkMRPinclusiveOfVAT)
-        Me.Controls.Add(Me.chkTrackSerialNumbers)
-        Me.Controls.Add(Me.lblHSNCode)
-        Me.Controls.Add(Me.txtHSNCode)
-        Me.Controls.Add(Me.cmbUnder)
-        Me.Controls.Add(Me.cmbCategory)
-        Me.Controls.Add(Me.cmbUnits)
-        Me.Controls.Add(Me.cmbAltUnit)
-        Me.Controls.Add(Me.txtRateOfDuty)
-        Me.Controls.Add(Me.txtTariffClass)
-        Me.Controls.Add(Me.txtMRP)
-        Me.Controls.Add(Me.chkIsInactive)
-        Me.Controls.Add(Me.chkTraderExciseDetails)
-        Me.Controls.Add(Me.lblWarranty)
-        Me.Controls.Add(Me.cboWarranty)
-        Me.Controls.Add(Me.chkItemIsNotDiscountable)
-        Me.Controls.Add(Me.cboBarcodeType)
-        Me.Controls.Add(Me.lblBarcodeType)
-        Me.Controls.Add(Me.chkAllowCommission)
-        Me.Controls.Add(Me.picBarcode)
-        Me.Controls.Add(Me.txtGrossWeight)
-        Me.Controls.Add(Me.txtNettWeight)
-        Me.Controls.Add(Me.lblGrossWeight)
-        Me.Controls.Add(Me.lblNettWeight)
-        Me.Controls.Add(Me.txtOpRate)
-        Me.Controls.Add(Me.txtRateValue)
-        Me.Controls.Add(Me.txtQuantity)
-        Me.Controls.Add(Me.lblQtyUnit)
-        Me.Controls.Add(Me.lblPerVal)
-        Me.Controls.Add(Me.lblValue)
-        Me.Controls.Add(Me.lblPer)
-        Me.Controls.Add(Me.lblQuantity)
-        Me.Controls.Add(Me.lblRate)
-        Me.Controls.Add(Me.btnPicture)
-        Me.Controls.Add(Me.splblOpeningBalance)
-        Me.Controls.Add(Me.lblPicture)
-        Me.Controls.Add(Me.splblOptions)
-        Me.Controls.Add(Me.splblTax)
-        Me.Controls.Add(Me.splblBehaviour)
-        Me.Controls.Add(Me.splblPackaging)
-        Me.Controls.Add(Me.splblAdvanced)
-        Me.Controls.Add(Me.chkSetSubstituteItems)
-        Me.Controls.Add(Me.lblUnit2)
-        Me.Controls.Add(Me.cmbUnit2)
-        Me.Controls.Add(Me.cmbUnit3)
-        Me.Controls.Add(Me.lblUnit3)
-        Me.Controls.Add(Me.Label8)
-        Me.Controls.Add(Me.txtModel)
-        Me.Controls.Add(Me.Label10)
-        Me.Controls.Add(Me.splblGeneral)
-        Me.Controls.Add(Me.Label15)
-        Me.Controls.Add(Me.cboManufacturer)
-        Me.Controls.Add(Me.cboBrand)
-        Me.Controls.Add(Me.chkRateInclusiveOfVAT)
-        Me.Controls.Add(Me.lblSupplierItemName)
-        Me.Controls.Add(Me.cboSupplier)
-        Me.Controls.Add(Me.txtSupplierItemName)
-        Me.Controls.Add(Me.lblSupplier)
-        Me.Controls.Add(Me.txtBin)
-        Me.Controls.Add(Me.lblBin)
-        Me.Controls.Add(Me.splStorage)
-        Me.Controls.Add(Me.lblUnitForPrinting)
-        Me.Controls.Add(Me.splblPrinting)
-        Me.Controls.Add(Me.cboUnitForPrinting)
-        Me.Controls.Add(Me.lblExMfgAvgContentPerPkg)
-        Me.Controls.Add(Me.lblExMfgIdentificationMark)
-        Me.Controls.Add(Me.txtExMfgIdentificationMark)
-        Me.Controls.Add(Me.txtExMfgAvgContentPerPkg)
-        Me.Controls.Add(Me.lblExMfgItemName)
-        Me.Controls.Add(Me.txtExMfgItemName)
-        Me.Controls.Add(Me.lblExMfgAbetment)
-        Me.Controls.Add(Me.txtExMfgAbetment)
-        Me.Controls.Add(Me.cboTypeOfItem)
-        Me.Controls.Add(Me.lblTypeOfItem)
-        Me.Controls.Add(Me.chkUseForExciseManufacturing)
-        Me.Controls.Add(Me.ButtonOfficeXP21)
-        Me.Controls.Add(Me.Label6)
-        Me.Controls.Add(Me.lblConsumptionPeriod)
-        Me.Controls.Add(Me.lblConsumptionOfLast)
-        Me.Controls.Add(Me.txtConsumptionOfLast)
-        Me.Controls.Add(Me.lblReorderPriority)
-        Me.Controls.Add(Me.txtReorderRoundingLimit)
-        Me.Controls.Add(Me.lblReorderQty)
-        Me.Controls.Add(Me.txtReorderQty)
-        Me.Controls.Add(Me.cboConsumptionPeriod)
-        Me.Controls.Add(Me.cboReorderPriority)
-        Me.Controls.Add(Me.lblReorderRoundingMethod)
-        Me.Controls.Add(Me.lblReorderRoundingLimit)
-        Me.Controls.Add(Me.cboReorderRoundingMethod)
-        Me.Controls.Add(Me.seplblReorderLevel)
-        Me.Controls.Add(Me.lblMOConsumptionPeriod)
-        Me.Controls.Add(Me.lblMOConsumptionOfLast)
-        Me.Controls.Add(Me.txtMOConsumptionOfLast)
-        Me.Controls.Add(Me.lblMinOrderPriority)
-        Me.Controls.Add(Me.lblMinimumQty)
-        Me.Controls.Add(Me.txtMinimumQty)
-        Me.Controls.Add(Me.cboMOConsumptionPeriod)
-        Me.Controls.Add(Me.cboMinOrderPriority)
-        Me.Controls.Add(Me.lblMinOrderRoundingMethod)
-        Me.Controls.Add(Me.txtMinOrderRoundingLimit)
-        Me.Controls.Add(Me.lblMinOrderRoundingLimit)
-        Me.Controls.Add(Me.cboMinOrderRoundingMethod)
-        Me.Controls.Add(Me.seplblMinimumOrder)
-        Me.Controls.Add(Me.chkIsNonReturnable)
-        Me.Controls.Add(Me.cmdOpenAttachments)
-        Me.Controls.Add(Me.lblHeight)
-        Me.Controls.Add(Me.lblWidth)
-        Me.Controls.Add(Me.lblLength)
-        Me.Controls.Add(Me.txtHeight)
-        Me.Controls.Add(Me.txtWidth)
-        Me.Controls.Add(Me.txtLength)
-        Me.Controls.Add(Me.cboUnitForHeight)
-        Me.Controls.Add(Me.cboUnitForWidth)
-        Me.Controls.Add(Me.cboUnitForLength)
-        Me.Controls.Add(Me.chkCostCentres)
-        Me.Controls.Add(Me.chkAttributes)
-        Me.Controls.Add(Me.cmbExpiryDateFormat)
-        Me.Controls.Add(Me.lblExpiry)
-        Me.Controls.Add(Me.lblMRP)
-        Me.Controls.Add(Me.txtDummy1)
-        Me.Controls.Add(Me.txtDummy2)
-        Me.Controls.Add(Me.txtDummy3)
-        Me.Controls.Add(Me.txtDummy4)
-        Me.Controls.Add(Me.txtDummy5)
+        '
+        'Names
+        '
+        Me.pnlAltUnitDetails.Name = "pnlAltUnitDetails"
+        Me.cmbCostMethod.Name = "cmbCostMethod"
+        Me.grdAlias.Name = "grdAlias"
+        Me.txtWhere.Name = "txtWhere"
+        Me.txtBase.Name = "txtBase"
+        Me.txtDesc.Name = "txtDesc"
+        Me.chkUseExpBatch.Name = "chkUseExpBatch"
+        Me.chkRejectionsAsScrap.Name = "chkRejectionsAsScrap"
+        Me.chkPurchaseAsConsumed.Name = "chkPurchaseAsConsumed"
+        Me.chkSalesAsMfg.Name = "chkSalesAsMfg"
+        Me.chkNegativeBalance.Name = "chkNegativeBalance"
+        Me.chkIgnorePhyDiff.Name = "chkIgnorePhyDiff"
+        Me.chkBoM.Name = "chkBoM"
+        Me.chkSetStdRate.Name = "chkSetStdRate"
+        Me.chkExpiryDate.Name = "chkExpiryDate"
+        Me.chkTrackMfgDate.Name = "chkTrackMfgDate"
+        Me.chkMaintainBatch.Name = "chkMaintainBatch"
+        Me.txtRemarks.Name = "txtRemarks"
+        Me.chkSpecifyDefaultLedgers.Name = "chkSpecifyDefaultLedgers"
+        Me.txtPartNo.Name = "txtPartNo"
+        Me.txtName.Name = "txtName"
+        Me.lblWhere.Name = "lblWhere"
+        Me.lblAlt.Name = "lblAlt"
+        Me.lblBase.Name = "lblBase"
+        Me.lblDesc.Name = "lblDesc"
+        Me.lblCostMethod.Name = "lblCostMethod"
+        Me.lblTariffClass.Name = "lblTariffClass"
+        Me.lblRateOfDuty.Name = "lblRateOfDuty"
+        Me.lblRemarks.Name = "lblRemarks"
+        Me.lblUnits.Name = "lblUnits"
+        Me.lblAltUnit.Name = "lblAltUnit"
+        Me.lblUnder.Name = "lblUnder"
+        Me.lblCategory.Name = "lblCategory"
+        Me.lblAlias.Name = "lblAlias"
+        Me.lblPartNo.Name = "lblPartNo"
+        Me.lblName.Name = "lblName"
+        Me.txtVat.Name = "txtVat"
+        Me.Panel2.Name = "Panel2"
+        Me.Label1.Name = "Label1"
+        Me.chkMRPinclusiveOfVAT.Name = "chkMRPinclusiveOfVAT"
+        Me.chkTrackSerialNumbers.Name = "chkTrackSerialNumbers"
+        Me.lblHSNCode.Name = "lblHSNCode"
+        Me.txtHSNCode.Name = "txtHSNCode"
+        Me.tblAdvancedMain.Name = "tblAdvancedMain"
+        Me.cmbUnder.Name = "cmbUnder"
+        Me.cmbCategory.Name = "cmbCategory"
+        Me.cmbUnits.Name = "cmbUnits"
+        Me.cmbAltUnit.Name = "cmbAltUnit"
+        Me.txtRateOfDuty.Name = "txtRateOfDuty"
+        Me.txtTariffClass.Name = "txtTariffClass"
+        Me.txtMRP.Name = "txtMRP"
+        Me.chkIsInactive.Name = "chkIsInactive"
+        Me.chkTraderExciseDetails.Name = "chkTraderExciseDetails"
+        Me.lblWarranty.Name = "lblWarranty"
+        Me.cboWarranty.Name = "cboWarranty"
+        Me.chkItemIsNotDiscountable.Name = "chkItemIsNotDiscountable"
+        Me.cboBarcodeType.Name = "cboBarcodeType"
+        Me.lblBarcodeType.Name = "lblBarcodeType"
+        Me.chkAllowCommission.Name = "chkAllowCommission"
+        Me.TabControl1.Name = "TabControl1"
+        Me.pageGeneral.Name = "pageGeneral"
+        Me.pageAdvanced.Name = "pageAdvanced"
+        Me.pageAttachment.Name = "pageAttachment"
+        Me.tblGeneralLeft.Name = "tblGeneralLeft"
+        Me.picBarcode.Name = "picBarcode"
+        Me.txtGrossWeight.Name = "txtGrossWeight"
+        Me.txtNettWeight.Name = "txtNettWeight"
+        Me.lblGrossWeight.Name = "lblGrossWeight"
+        Me.lblNettWeight.Name = "lblNettWeight"
+        Me.tblGeneralRight.Name = "tblGeneralRight"
+        Me.tblGeneralMain.Name = "tblGeneralMain"
+        Me.grpOpBalance.Name = "grpOpBalance"
+        Me.txtOpRate.Name = "txtOpRate"
+        Me.txtRateValue.Name = "txtRateValue"
+        Me.txtQuantity.Name = "txtQuantity"
+        Me.lblQtyUnit.Name = "lblQtyUnit"
+        Me.lblPerVal.Name = "lblPerVal"
+        Me.lblValue.Name = "lblValue"
+        Me.lblPer.Name = "lblPer"
+        Me.lblQuantity.Name = "lblQuantity"
+        Me.lblRate.Name = "lblRate"
+        Me.btnPicture.Name = "btnPicture"
+        Me.splblOpeningBalance.Name = "splblOpeningBalance"
+        Me.lblPicture.Name = "lblPicture"
+        Me.splblOptions.Name = "splblOptions"
+        Me.splblTax.Name = "splblTax"
+        Me.tblAdvancedRight.Name = "tblAdvancedRight"
+        Me.splblBehaviour.Name = "splblBehaviour"
+        Me.tblAdvancedLeft.Name = "tblAdvancedLeft"
+        Me.splblPackaging.Name = "splblPackaging"
+        Me.splblAdvanced.Name = "splblAdvanced"
+        Me.tblOpeningBalance.Name = "tblOpeningBalance"
+        Me.chkSetSubstituteItems.Name = "chkSetSubstituteItems"
+        Me.lblUnit2.Name = "lblUnit2"
+        Me.cmbUnit2.Name = "cmbUnit2"
+        Me.cmbUnit3.Name = "cmbUnit3"
+        Me.lblUnit3.Name = "lblUnit3"
+        Me.pageSupplier.Name = "pageSupplier"
+        Me.tblSupplierMain.Name = "tblSupplierMain"
+        Me.tblSupplierLeft.Name = "tblSupplierLeft"
+        Me.Label8.Name = "Label8"
+        Me.txtModel.Name = "txtModel"
+        Me.Label10.Name = "Label10"
+        Me.splblGeneral.Name = "splblGeneral"
+        Me.Label15.Name = "Label15"
+        Me.cboManufacturer.Name = "cboManufacturer"
+        Me.cboBrand.Name = "cboBrand"
+        Me.chkRateInclusiveOfVAT.Name = "chkRateInclusiveOfVAT"
+        Me.lblSupplierItemName.Name = "lblSupplierItemName"
+        Me.cboSupplier.Name = "cboSupplier"
+        Me.txtSupplierItemName.Name = "txtSupplierItemName"
+        Me.lblSupplier.Name = "lblSupplier"
+        Me.txtBin.Name = "txtBin"
+        Me.lblBin.Name = "lblBin"
+        Me.splStorage.Name = "splStorage"
+        Me.barDockControlTop.Name = "barDockControlTop"
+        Me.barDockControlBottom.Name = "barDockControlBottom"
+        Me.barDockControlLeft.Name = "barDockControlLeft"
+        Me.barDockControlRight.Name = "barDockControlRight"
+        Me.lblUnitForPrinting.Name = "lblUnitForPrinting"
+        Me.splblPrinting.Name = "splblPrinting"
+        Me.cboUnitForPrinting.Name = "cboUnitForPrinting"
+        Me.pageExciseManufacturing.Name = "pageExciseManufacturing"
+        Me.tblExMfgMain.Name = "tblExMfgMain"
+        Me.tblExMfgLeft.Name = "tblExMfgLeft"
+        Me.lblExMfgAvgContentPerPkg.Name = "lblExMfgAvgContentPerPkg"
+        Me.lblExMfgIdentificationMark.Name = "lblExMfgIdentificationMark"
+        Me.txtExMfgIdentificationMark.Name = "txtExMfgIdentificationMark"
+        Me.txtExMfgAvgContentPerPkg.Name = "txtExMfgAvgContentPerPkg"
+        Me.lblExMfgItemName.Name = "lblExMfgItemName"
+        Me.txtExMfgItemName.Name = "txtExMfgItemName"
+        Me.lblExMfgAbetment.Name = "lblExMfgAbetment"
+        Me.txtExMfgAbetment.Name = "txtExMfgAbetment"
+        Me.cboTypeOfItem.Name = "cboTypeOfItem"
+        Me.lblTypeOfItem.Name = "lblTypeOfItem"
+        Me.chkUseForExciseManufacturing.Name = "chkUseForExciseManufacturing"
+        Me.pageReorderLevel.Name = "pageReorderLevel"
+        Me.ButtonOfficeXP21.Name = "ButtonOfficeXP21"
+        Me.Label6.Name = "Label6"
+        Me.tblReorderLevelMain.Name = "tblReorderLevelMain"
+        Me.tblReorderLevelLeft.Name = "tblReorderLevelLeft"
+        Me.lblConsumptionPeriod.Name = "lblConsumptionPeriod"
+        Me.lblConsumptionOfLast.Name = "lblConsumptionOfLast"
+        Me.txtConsumptionOfLast.Name = "txtConsumptionOfLast"
+        Me.lblReorderPriority.Name = "lblReorderPriority"
+        Me.txtReorderRoundingLimit.Name = "txtReorderRoundingLimit"
+        Me.lblReorderQty.Name = "lblReorderQty"
+        Me.txtReorderQty.Name = "txtReorderQty"
+        Me.cboConsumptionPeriod.Name = "cboConsumptionPeriod"
+        Me.cboReorderPriority.Name = "cboReorderPriority"
+        Me.lblReorderRoundingMethod.Name = "lblReorderRoundingMethod"
+        Me.lblReorderRoundingLimit.Name = "lblReorderRoundingLimit"
+        Me.cboReorderRoundingMethod.Name = "cboReorderRoundingMethod"
+        Me.seplblReorderLevel.Name = "seplblReorderLevel"
+        Me.tblReorderLevelRight.Name = "tblReorderLevelRight"
+        Me.lblMOConsumptionPeriod.Name = "lblMOConsumptionPeriod"
+        Me.lblMOConsumptionOfLast.Name = "lblMOConsumptionOfLast"
+        Me.txtMOConsumptionOfLast.Name = "txtMOConsumptionOfLast"
+        Me.lblMinOrderPriority.Name = "lblMinOrderPriority"
+        Me.lblMinimumQty.Name = "lblMinimumQty"
+        Me.txtMinimumQty.Name = "txtMinimumQty"
+        Me.cboMOConsumptionPeriod.Name = "cboMOConsumptionPeriod"
+        Me.cboMinOrderPriority.Name = "cboMinOrderPriority"
+        Me.lblMinOrderRoundingMethod.Name = "lblMinOrderRoundingMethod"
+        Me.txtMinOrderRoundingLimit.Name = "txtMinOrderRoundingLimit"
+        Me.lblMinOrderRoundingLimit.Name = "lblMinOrderRoundingLimit"
+        Me.cboMinOrderRoundingMethod.Name = "cboMinOrderRoundingMethod"
+        Me.seplblMinimumOrder.Name = "seplblMinimumOrder"
+        Me.chkIsNonReturnable.Name = "chkIsNonReturnable"
+        Me.cmdOpenAttachments.Name = "cmdOpenAttachments"
+        Me.lblHeight.Name = "lblHeight"
+        Me.lblWidth.Name = "lblWidth"
+        Me.lblLength.Name = "lblLength"
+        Me.txtHeight.Name = "txtHeight"
+        Me.txtWidth.Name = "txtWidth"
+        Me.txtLength.Name = "txtLength"
+        Me.cboUnitForHeight.Name = "cboUnitForHeight"
+        Me.cboUnitForWidth.Name = "cboUnitForWidth"
+        Me.cboUnitForLength.Name = "cboUnitForLength"
+        Me.chkCostCentres.Name = "chkCostCentres"
+        Me.chkAttributes.Name = "chkAttributes"
+        Me.cmbExpiryDateFormat.Name = "cmbExpiryDateFormat"
+        Me.lblExpiry.Name = "lblExpiry"
+        Me.pnlExpiry.Name = "pnlExpiry"
+        Me.tblExpiryFormat.Name = "tblExpiryFormat"
+        Me.lblMRP.Name = "lblMRP"
+        Me.txtDummy1.Name = "txtDummy1"
+        Me.txtDummy2.Name = "txtDummy2"
+        Me.txtDummy3.Name = "txtDummy3"
+        Me.txtDummy4.Name = "txtDummy4"
+        Me.txtDummy5.Name = "txtDummy5"
+        '
+        'TabControl1
+        '
+        Me.pageGeneral.Text = "General"
+        Me.pageGeneral.AutoScroll = True
+        Me.TabControl1.TabPages.Add(Me.pageGeneral)
+        Me.pageAdvanced.Text = "Advanced"
+        Me.pageAdvanced.AutoScroll = True
+        Me.TabControl1.TabPages.Add(Me.pageAdvanced)
+        Me.pageExciseManufacturing.Text = "Excise Manufacturing"
+        Me.pageExciseManufacturing.AutoScroll = True
+        Me.TabControl1.TabPages.Add(Me.pageExciseManufacturing)
+        Me.pageSupplier.Text = "Supplier"
+        Me.pageSupplier.AutoScroll = True
+        Me.TabControl1.TabPages.Add(Me.pageSupplier)
+        Me.pageAttachment.Text = "Attachments"
+        Me.pageAttachment.AutoScroll = True
+        Me.TabControl1.TabPages.Add(Me.pageAttachment)
+        Me.pageReorderLevel.Text = "Reorder Level"
+        Me.pageReorderLevel.AutoScroll = True
+        Me.TabControl1.TabPages.Add(Me.pageReorderLevel)
+        Me.TabControl1.Size = New System.Drawing.Size(940, 620)
+        '
+        'pageGeneral: the item's fields on the left, tax and packaging on the right, the opening balance below
+        '
+        Me.tblGeneralMain.ColumnCount = 4
+        Me.tblGeneralMain.AutoSize = True
+        Me.tblGeneralMain.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.pageGeneral.Controls.Add(Me.tblGeneralMain)
+        Me.Panel2.AutoSize = True
+        Me.Panel2.Controls.Add(Me.tblGeneralLeft)
+        Me.tblGeneralMain.Controls.Add(Me.Panel2, 0, 0)
+        Me.tblGeneralMain.Controls.Add(Me.tblGeneralRight, 0, 1)
+        Me.tblGeneralMain.SetColumnSpan(Me.tblGeneralRight, 4)
+        Me.tblGeneralMain.Controls.Add(Me.splblOpeningBalance, 0, 2)
+        Me.tblGeneralMain.SetColumnSpan(Me.splblOpeningBalance, 4)
+        Me.grpOpBalance.AutoSize = True
+        Me.grpOpBalance.Controls.Add(Me.tblOpeningBalance)
+        Me.tblGeneralMain.Controls.Add(Me.grpOpBalance, 0, 3)
+        Me.tblGeneralMain.SetColumnSpan(Me.grpOpBalance, 4)
+        Me.tblGeneralLeft.ColumnCount = 3
+        Me.tblGeneralLeft.AutoSize = True
+        Me.tblGeneralLeft.Controls.Add(Me.splblGeneral, 0, 0)
+        Me.tblGeneralLeft.SetColumnSpan(Me.splblGeneral, 3)
+        Me.tblGeneralLeft.Controls.Add(Me.lblName, 0, 1)
+        Me.tblGeneralLeft.Controls.Add(Me.txtName, 1, 1)
+        Me.tblGeneralLeft.Controls.Add(Me.lblPartNo, 0, 2)
+        Me.tblGeneralLeft.Controls.Add(Me.txtPartNo, 1, 2)
+        Me.tblGeneralLeft.Controls.Add(Me.Label8, 0, 3)
+        Me.tblGeneralLeft.Controls.Add(Me.txtModel, 1, 3)
+        Me.tblGeneralLeft.Controls.Add(Me.lblSupplier, 0, 4)
+        Me.tblGeneralLeft.Controls.Add(Me.cboSupplier, 1, 4)
+        Me.tblGeneralLeft.Controls.Add(Me.lblSupplierItemName, 0, 5)
+        Me.tblGeneralLeft.Controls.Add(Me.txtSupplierItemName, 1, 5)
+        Me.tblGeneralLeft.Controls.Add(Me.lblAlias, 0, 6)
+        Me.tblGeneralLeft.Controls.Add(Me.grdAlias, 1, 6)
+        Me.tblGeneralLeft.Controls.Add(Me.Label10, 0, 7)
+        Me.tblGeneralLeft.Controls.Add(Me.cboBrand, 1, 7)
+        Me.tblGeneralLeft.Controls.Add(Me.Label15, 0, 8)
+        Me.tblGeneralLeft.Controls.Add(Me.cboManufacturer, 1, 8)
+        Me.tblGeneralLeft.Controls.Add(Me.lblDesc, 0, 9)
+        Me.tblGeneralLeft.Controls.Add(Me.txtDesc, 1, 9)
+        Me.tblGeneralLeft.Controls.Add(Me.lblRemarks, 0, 10)
+        Me.tblGeneralLeft.Controls.Add(Me.txtRemarks, 1, 10)
+        Me.tblGeneralLeft.Controls.Add(Me.lblWarranty, 0, 11)
+        Me.tblGeneralLeft.Controls.Add(Me.cboWarranty, 1, 11)
+        Me.tblGeneralLeft.Controls.Add(Me.lblBarcodeType, 0, 12)
+        Me.tblGeneralLeft.Controls.Add(Me.cboBarcodeType, 1, 12)
+        Me.tblGeneralLeft.Controls.Add(Me.picBarcode, 1, 13)
+        Me.grdAlias.Size = New System.Drawing.Size(250, 60)
+        Me.picBarcode.Size = New System.Drawing.Size(250, 40)
+        Me.tblGeneralRight.ColumnCount = 3
+        Me.tblGeneralRight.AutoSize = True
+        Me.tblGeneralRight.Controls.Add(Me.splblTax, 0, 0)
+        Me.tblGeneralRight.SetColumnSpan(Me.splblTax, 3)
+        Me.tblGeneralRight.Controls.Add(Me.Label1, 0, 1)
+        Me.tblGeneralRight.Controls.Add(Me.txtVat, 1, 1)
+        Me.tblGeneralRight.Controls.Add(Me.lblHSNCode, 0, 2)
+        Me.tblGeneralRight.Controls.Add(Me.txtHSNCode, 1, 2)
+        Me.tblGeneralRight.Controls.Add(Me.lblMRP, 0, 3)
+        Me.tblGeneralRight.Controls.Add(Me.txtMRP, 1, 3)
+        Me.tblGeneralRight.Controls.Add(Me.chkMRPinclusiveOfVAT, 1, 4)
+        Me.tblGeneralRight.Controls.Add(Me.chkRateInclusiveOfVAT, 1, 5)
+        Me.tblGeneralRight.Controls.Add(Me.splblPackaging, 0, 6)
+        Me.tblGeneralRight.SetColumnSpan(Me.splblPackaging, 3)
+        Me.tblGeneralRight.Controls.Add(Me.lblGrossWeight, 0, 7)
+        Me.tblGeneralRight.Controls.Add(Me.txtGrossWeight, 1, 7)
+        Me.tblGeneralRight.Controls.Add(Me.lblNettWeight, 0, 8)
+        Me.tblGeneralRight.Controls.Add(Me.txtNettWeight, 1, 8)
+        Me.tblGeneralRight.Controls.Add(Me.lblHeight, 0, 9)
+        Me.tblGeneralRight.Controls.Add(Me.txtHeight, 1, 9)
+        Me.tblGeneralRight.Controls.Add(Me.cboUnitForHeight, 2, 9)
+        Me.tblGeneralRight.Controls.Add(Me.lblWidth, 0, 10)
+        Me.tblGeneralRight.Controls.Add(Me.txtWidth, 1, 10)
+        Me.tblGeneralRight.Controls.Add(Me.cboUnitForWidth, 2, 10)
+        Me.tblGeneralRight.Controls.Add(Me.lblLength, 0, 11)
+        Me.tblGeneralRight.Controls.Add(Me.txtLength, 1, 11)
+        Me.tblGeneralRight.Controls.Add(Me.cboUnitForLength, 2, 11)
+        Me.tblGeneralRight.Controls.Add(Me.splblPrinting, 0, 12)
+        Me.tblGeneralRight.SetColumnSpan(Me.splblPrinting, 3)
+        Me.tblGeneralRight.Controls.Add(Me.lblUnitForPrinting, 0, 13)
+        Me.tblGeneralRight.Controls.Add(Me.cboUnitForPrinting, 1, 13)
+        Me.tblGeneralRight.Controls.Add(Me.lblPicture, 0, 14)
+        Me.tblGeneralRight.Controls.Add(Me.btnPicture, 1, 14)
+        Me.tblOpeningBalance.ColumnCount = 7
+        Me.tblOpeningBalance.AutoSize = True
+        Me.tblOpeningBalance.Controls.Add(Me.txtQuantity, 0, 0)
+        Me.tblOpeningBalance.Controls.Add(Me.txtOpRate, 2, 0)
+        Me.tblOpeningBalance.Controls.Add(Me.lblPer, 4, 0)
+        Me.tblOpeningBalance.Controls.Add(Me.lblPerVal, 5, 0)
+        Me.tblOpeningBalance.Controls.Add(Me.txtRateValue, 6, 0)
+        Me.tblOpeningBalance.Controls.Add(Me.lblQuantity, 0, 1)
+        Me.tblOpeningBalance.Controls.Add(Me.lblQtyUnit, 1, 1)
+        Me.tblOpeningBalance.Controls.Add(Me.lblRate, 2, 1)
+        Me.tblOpeningBalance.Controls.Add(Me.lblValue, 6, 1)
+        '
+        'pageAdvanced: units and grouping on the left, options and behaviour on the right
+        '
+        Me.tblAdvancedMain.ColumnCount = 2
+        Me.tblAdvancedMain.AutoSize = True
+        Me.tblAdvancedMain.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.pageAdvanced.Controls.Add(Me.tblAdvancedMain)
+        Me.tblAdvancedMain.Controls.Add(Me.tblAdvancedLeft, 0, 0)
+        Me.tblAdvancedMain.Controls.Add(Me.tblAdvancedRight, 1, 0)
+        Me.tblAdvancedLeft.ColumnCount = 3
+        Me.tblAdvancedLeft.AutoSize = True
+        Me.tblAdvancedLeft.Controls.Add(Me.splblAdvanced, 0, 0)
+        Me.tblAdvancedLeft.SetColumnSpan(Me.splblAdvanced, 3)
+        Me.tblAdvancedLeft.Controls.Add(Me.lblUnits, 0, 1)
+        Me.tblAdvancedLeft.Controls.Add(Me.cmbUnits, 1, 1)
+        Me.tblAdvancedLeft.Controls.Add(Me.lblAltUnit, 0, 2)
+        Me.tblAdvancedLeft.Controls.Add(Me.cmbAltUnit, 1, 2)
+        Me.tblAdvancedLeft.Controls.Add(Me.lblCategory, 0, 3)
+        Me.tblAdvancedLeft.Controls.Add(Me.cmbCategory, 1, 3)
+        Me.tblAdvancedLeft.Controls.Add(Me.lblUnder, 0, 4)
+        Me.tblAdvancedLeft.Controls.Add(Me.cmbUnder, 1, 4)
+        Me.tblAdvancedLeft.Controls.Add(Me.lblUnit2, 0, 5)
+        Me.tblAdvancedLeft.Controls.Add(Me.cmbUnit2, 1, 5)
+        Me.tblAdvancedLeft.Controls.Add(Me.lblUnit3, 0, 6)
+        Me.tblAdvancedLeft.Controls.Add(Me.cmbUnit3, 1, 6)
+        Me.tblAdvancedLeft.Controls.Add(Me.lblBase, 0, 7)
+        Me.tblAdvancedLeft.Controls.Add(Me.txtBase, 1, 7)
+        Me.tblAdvancedLeft.Controls.Add(Me.lblWhere, 0, 8)
+        Me.tblAdvancedLeft.Controls.Add(Me.txtWhere, 1, 8)
+        Me.tblAdvancedLeft.Controls.Add(Me.lblAlt, 0, 9)
+        Me.tblAdvancedLeft.Controls.Add(Me.pnlAltUnitDetails, 1, 9)
+        Me.tblAdvancedLeft.Controls.Add(Me.lblTariffClass, 0, 10)
+        Me.tblAdvancedLeft.Controls.Add(Me.txtTariffClass, 1, 10)
+        Me.tblAdvancedLeft.Controls.Add(Me.lblRateOfDuty, 0, 11)
+        Me.tblAdvancedLeft.Controls.Add(Me.txtRateOfDuty, 1, 11)
+        Me.tblAdvancedLeft.Controls.Add(Me.lblCostMethod, 0, 12)
+        Me.tblAdvancedLeft.Controls.Add(Me.cmbCostMethod, 1, 12)
+        Me.tblAdvancedLeft.Controls.Add(Me.lblExpiry, 0, 13)
+        Me.tblAdvancedLeft.Controls.Add(Me.pnlExpiry, 1, 13)
+        Me.tblAdvancedLeft.Controls.Add(Me.splStorage, 0, 14)
+        Me.tblAdvancedLeft.SetColumnSpan(Me.splStorage, 3)
+        Me.tblAdvancedLeft.Controls.Add(Me.lblBin, 0, 15)
+        Me.tblAdvancedLeft.Controls.Add(Me.txtBin, 1, 15)
+        Me.pnlAltUnitDetails.AutoSize = True
+        Me.pnlExpiry.AutoSize = True
+        Me.tblExpiryFormat.AutoSize = True
+        Me.tblExpiryFormat.Controls.Add(Me.cmbExpiryDateFormat, 0, 0)
+        Me.pnlExpiry.Controls.Add(Me.tblExpiryFormat)
+        Me.tblAdvancedRight.ColumnCount = 1
+        Me.tblAdvancedRight.AutoSize = True
+        Me.tblAdvancedRight.Controls.Add(Me.splblOptions)
+        Me.tblAdvancedRight.Controls.Add(Me.chkMaintainBatch)
+        Me.tblAdvancedRight.Controls.Add(Me.chkTrackMfgDate)
+        Me.tblAdvancedRight.Controls.Add(Me.chkExpiryDate)
+        Me.tblAdvancedRight.Controls.Add(Me.chkUseExpBatch)
+        Me.tblAdvancedRight.Controls.Add(Me.chkTrackSerialNumbers)
+        Me.tblAdvancedRight.Controls.Add(Me.chkBoM)
+        Me.tblAdvancedRight.Controls.Add(Me.chkSetStdRate)
+        Me.tblAdvancedRight.Controls.Add(Me.chkSpecifyDefaultLedgers)
+        Me.tblAdvancedRight.Controls.Add(Me.chkSetSubstituteItems)
+        Me.tblAdvancedRight.Controls.Add(Me.chkAttributes)
+        Me.tblAdvancedRight.Controls.Add(Me.chkCostCentres)
+        Me.tblAdvancedRight.Controls.Add(Me.chkTraderExciseDetails)
+        Me.tblAdvancedRight.Controls.Add(Me.splblBehaviour)
+        Me.tblAdvancedRight.Controls.Add(Me.chkNegativeBalance)
+        Me.tblAdvancedRight.Controls.Add(Me.chkIgnorePhyDiff)
+        Me.tblAdvancedRight.Controls.Add(Me.chkSalesAsMfg)
+        Me.tblAdvancedRight.Controls.Add(Me.chkPurchaseAsConsumed)
+        Me.tblAdvancedRight.Controls.Add(Me.chkRejectionsAsScrap)
+        Me.tblAdvancedRight.Controls.Add(Me.chkItemIsNotDiscountable)
+        Me.tblAdvancedRight.Controls.Add(Me.chkAllowCommission)
+        Me.tblAdvancedRight.Controls.Add(Me.chkIsNonReturnable)
+        Me.tblAdvancedRight.Controls.Add(Me.chkIsInactive)
+        '
+        'pageExciseManufacturing
+        '
+        Me.tblExMfgMain.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.pageExciseManufacturing.Controls.Add(Me.tblExMfgMain)
+        Me.tblExMfgMain.Controls.Add(Me.tblExMfgLeft, 0, 0)
+        Me.tblExMfgLeft.ColumnCount = 3
+        Me.tblExMfgLeft.AutoSize = True
+        Me.tblExMfgLeft.Controls.Add(Me.chkUseForExciseManufacturing, 0, 0)
+        Me.tblExMfgLeft.SetColumnSpan(Me.chkUseForExciseManufacturing, 3)
+        Me.tblExMfgLeft.Controls.Add(Me.lblExMfgItemName, 0, 1)
+        Me.tblExMfgLeft.Controls.Add(Me.txtExMfgItemName, 1, 1)
+        Me.tblExMfgLeft.Controls.Add(Me.lblTypeOfItem, 0, 2)
+        Me.tblExMfgLeft.Controls.Add(Me.cboTypeOfItem, 1, 2)
+        Me.tblExMfgLeft.Controls.Add(Me.lblExMfgAbetment, 0, 3)
+        Me.tblExMfgLeft.Controls.Add(Me.txtExMfgAbetment, 1, 3)
+        Me.tblExMfgLeft.Controls.Add(Me.lblExMfgIdentificationMark, 0, 4)
+        Me.tblExMfgLeft.Controls.Add(Me.txtExMfgIdentificationMark, 1, 4)
+        Me.tblExMfgLeft.Controls.Add(Me.lblExMfgAvgContentPerPkg, 0, 5)
+        Me.tblExMfgLeft.Controls.Add(Me.txtExMfgAvgContentPerPkg, 1, 5)
+        '
+        'pageSupplier, pageAttachment
+        '
+        Me.tblSupplierMain.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.tblSupplierMain.Controls.Add(Me.tblSupplierLeft, 0, 0)
+        Me.pageSupplier.Controls.Add(Me.tblSupplierMain)
+        Me.cmdOpenAttachments.Location = New System.Drawing.Point(8, 8)
+        Me.cmdOpenAttachments.AutoSize = True
+        Me.pageAttachment.Controls.Add(Me.cmdOpenAttachments)
+        '
+        'pageReorderLevel: reorder level fields, then minimum order fields; the navigators go in columns 2 and 4
+        '
+        Me.tblReorderLevelMain.ColumnCount = 5
+        Me.tblReorderLevelMain.RowCount = 8
+        Me.tblReorderLevelMain.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.pageReorderLevel.Controls.Add(Me.tblReorderLevelMain)
+        Me.tblReorderLevelMain.Controls.Add(Me.tblReorderLevelLeft, 0, 0)
+        Me.tblReorderLevelMain.SetRowSpan(Me.tblReorderLevelLeft, 8)
+        Me.tblReorderLevelMain.Controls.Add(Me.tblReorderLevelRight, 3, 0)
+        Me.tblReorderLevelMain.SetRowSpan(Me.tblReorderLevelRight, 8)
+        Me.tblReorderLevelLeft.ColumnCount = 2
+        Me.tblReorderLevelLeft.AutoSize = True
+        Me.tblReorderLevelLeft.Controls.Add(Me.seplblReorderLevel, 0, 0)
+        Me.tblReorderLevelLeft.SetColumnSpan(Me.seplblReorderLevel, 2)
+        Me.tblReorderLevelLeft.Controls.Add(Me.lblReorderPriority, 0, 1)
+        Me.tblReorderLevelLeft.Controls.Add(Me.cboReorderPriority, 1, 1)
+        Me.tblReorderLevelLeft.Controls.Add(Me.lblConsumptionOfLast, 0, 2)
+        Me.tblReorderLevelLeft.Controls.Add(Me.txtConsumptionOfLast, 1, 2)
+        Me.tblReorderLevelLeft.Controls.Add(Me.lblConsumptionPeriod, 0, 3)
+        Me.tblReorderLevelLeft.Controls.Add(Me.cboConsumptionPeriod, 1, 3)
+        Me.tblReorderLevelLeft.Controls.Add(Me.lblReorderRoundingMethod, 0, 4)
+        Me.tblReorderLevelLeft.Controls.Add(Me.cboReorderRoundingMethod, 1, 4)
+        Me.tblReorderLevelLeft.Controls.Add(Me.lblReorderRoundingLimit, 0, 5)
+        Me.tblReorderLevelLeft.Controls.Add(Me.txtReorderRoundingLimit, 1, 5)
+        Me.tblReorderLevelLeft.Controls.Add(Me.lblReorderQty, 0, 6)
+        Me.tblReorderLevelLeft.Controls.Add(Me.txtReorderQty, 1, 6)
+        Me.tblReorderLevelRight.ColumnCount = 2
+        Me.tblReorderLevelRight.AutoSize = True
+        Me.tblReorderLevelRight.Controls.Add(Me.seplblMinimumOrder, 0, 0)
+        Me.tblReorderLevelRight.SetColumnSpan(Me.seplblMinimumOrder, 2)
+        Me.tblReorderLevelRight.Controls.Add(Me.lblMinOrderPriority, 0, 1)
+        Me.tblReorderLevelRight.Controls.Add(Me.cboMinOrderPriority, 1, 1)
+        Me.tblReorderLevelRight.Controls.Add(Me.lblMOConsumptionOfLast, 0, 2)
+        Me.tblReorderLevelRight.Controls.Add(Me.txtMOConsumptionOfLast, 1, 2)
+        Me.tblReorderLevelRight.Controls.Add(Me.lblMOConsumptionPeriod, 0, 3)
+        Me.tblReorderLevelRight.Controls.Add(Me.cboMOConsumptionPeriod, 1, 3)
+        Me.tblReorderLevelRight.Controls.Add(Me.lblMinOrderRoundingMethod, 0, 4)
+        Me.tblReorderLevelRight.Controls.Add(Me.cboMinOrderRoundingMethod, 1, 4)
+        Me.tblReorderLevelRight.Controls.Add(Me.lblMinOrderRoundingLimit, 0, 5)
+        Me.tblReorderLevelRight.Controls.Add(Me.txtMinOrderRoundingLimit, 1, 5)
+        Me.tblReorderLevelRight.Controls.Add(Me.lblMinimumQty, 0, 6)
+        Me.tblReorderLevelRight.Controls.Add(Me.txtMinimumQty, 1, 6)
+        '
+        'Texts
+        '
+        Me.splblOpeningBalance.Text = "Opening Balance"
+        Me.splblOpeningBalance.AutoSize = True
+        Me.splblGeneral.Text = "General"
+        Me.splblGeneral.AutoSize = True
+        Me.lblName.Text = "Name"
+        Me.lblName.AutoSize = True
+        Me.lblPartNo.Text = "Part No."
+        Me.lblPartNo.AutoSize = True
+        Me.Label8.Text = "Model"
+        Me.Label8.AutoSize = True
+        Me.lblSupplier.Text = "Supplier"
+        Me.lblSupplier.AutoSize = True
+        Me.lblSupplierItemName.Text = "Supplier's Item Name"
+        Me.lblSupplierItemName.AutoSize = True
+        Me.lblAlias.Text = "Alias"
+        Me.lblAlias.AutoSize = True
+        Me.Label10.Text = "Brand"
+        Me.Label10.AutoSize = True
+        Me.Label15.Text = "Manufacturer"
+        Me.Label15.AutoSize = True
+        Me.lblDesc.Text = "Description"
+        Me.lblDesc.AutoSize = True
+        Me.lblRemarks.Text = "Remarks"
+        Me.lblRemarks.AutoSize = True
+        Me.lblWarranty.Text = "Warranty"
+        Me.lblWarranty.AutoSize = True
+        Me.lblBarcodeType.Text = "Barcode Type"
+        Me.lblBarcodeType.AutoSize = True
+        Me.splblTax.Text = "Tax"
+        Me.splblTax.AutoSize = True
+        Me.Label1.Text = "VAT %"
+        Me.Label1.AutoSize = True
+        Me.lblHSNCode.Text = "HSN Code"
+        Me.lblHSNCode.AutoSize = True
+        Me.lblMRP.Text = "MRP"
+        Me.lblMRP.AutoSize = True
+        Me.chkMRPinclusiveOfVAT.Text = "MRP inclusive of VAT"
+        Me.chkMRPinclusiveOfVAT.AutoSize = True
+        Me.chkRateInclusiveOfVAT.Text = "Rate inclusive of VAT"
+        Me.chkRateInclusiveOfVAT.AutoSize = True
+        Me.splblPackaging.Text = "Packaging"
+        Me.splblPackaging.AutoSize = True
+        Me.lblGrossWeight.Text = "Gross Weight"
+        Me.lblGrossWeight.AutoSize = True
+        Me.lblNettWeight.Text = "Nett Weight"
+        Me.lblNettWeight.AutoSize = True
+        Me.lblHeight.Text = "Height"
+        Me.lblHeight.AutoSize = True
+        Me.lblWidth.Text = "Width"
+        Me.lblWidth.AutoSize = True
+        Me.lblLength.Text = "Length"
+        Me.lblLength.AutoSize = True
+        Me.splblPrinting.Text = "Printing"
+        Me.splblPrinting.AutoSize = True
+        Me.lblUnitForPrinting.Text = "Unit for Printing"
+        Me.lblUnitForPrinting.AutoSize = True
+        Me.lblPicture.Text = "Picture"
+        Me.lblPicture.AutoSize = True
+        Me.btnPicture.Text = "Picture..."
+        Me.btnPicture.AutoSize = True
+        Me.lblPer.Text = "per"
+        Me.lblPer.AutoSize = True
+        Me.lblQuantity.Text = "Quantity"
+        Me.lblQuantity.AutoSize = True
+        Me.lblRate.Text = "Rate"
+        Me.lblRate.AutoSize = True
+        Me.lblValue.Text = "Value"
+        Me.lblValue.AutoSize = True
+        Me.splblAdvanced.Text = "Units and Grouping"
+        Me.splblAdvanced.AutoSize = True
+        Me.lblUnits.Text = "Units"
+        Me.lblUnits.AutoSize = True
+        Me.lblAltUnit.Text = "Alternate Units"
+        Me.lblAltUnit.AutoSize = True
+        Me.lblCategory.Text = "Category"
+        Me.lblCategory.AutoSize = True
+        Me.lblUnder.Text = "Under"
+        Me.lblUnder.AutoSize = True
+        Me.lblUnit2.Text = "Unit 2"
+        Me.lblUnit2.AutoSize = True
+        Me.lblUnit3.Text = "Unit 3"
+        Me.lblUnit3.AutoSize = True
+        Me.lblBase.Text = "Base Units"
+        Me.lblBase.AutoSize = True
+        Me.lblWhere.Text = "Where"
+        Me.lblWhere.AutoSize = True
+        Me.lblAlt.Text = "Alternate Unit Details"
+        Me.lblAlt.AutoSize = True
+        Me.lblTariffClass.Text = "Tariff Classification"
+        Me.lblTariffClass.AutoSize = True
+        Me.lblRateOfDuty.Text = "Rate of Duty"
+        Me.lblRateOfDuty.AutoSize = True
+        Me.lblCostMethod.Text = "Costing Method"
+        Me.lblCostMethod.AutoSize = True
+        Me.lblExpiry.Text = "Expiry Date Format"
+        Me.lblExpiry.AutoSize = True
+        Me.splStorage.Text = "Storage"
+        Me.splStorage.AutoSize = True
+        Me.lblBin.Text = "Bin"
+        Me.lblBin.AutoSize = True
+        Me.splblOptions.Text = "Options"
+        Me.splblOptions.AutoSize = True
+        Me.chkMaintainBatch.Text = "Maintain in Batches"
+        Me.chkMaintainBatch.AutoSize = True
+        Me.chkTrackMfgDate.Text = "Track Date of Manufacture"
+        Me.chkTrackMfgDate.AutoSize = True
+        Me.chkExpiryDate.Text = "Use Expiry Dates"
+        Me.chkExpiryDate.AutoSize = True
+        Me.chkUseExpBatch.Text = "Use Expired Batches"
+        Me.chkUseExpBatch.AutoSize = True
+        Me.chkTrackSerialNumbers.Text = "Track Serial Numbers"
+        Me.chkTrackSerialNumbers.AutoSize = True
+        Me.chkBoM.Text = "Set Components (BOM)"
+        Me.chkBoM.AutoSize = True
+        Me.chkSetStdRate.Text = "Set Standard Rates"
+        Me.chkSetStdRate.AutoSize = True
+        Me.chkSpecifyDefaultLedgers.Text = "Specify Default Ledgers"
+        Me.chkSpecifyDefaultLedgers.AutoSize = True
+        Me.chkSetSubstituteItems.Text = "Set Substitute Items"
+        Me.chkSetSubstituteItems.AutoSize = True
+        Me.chkAttributes.Text = "Set Attributes"
+        Me.chkAttributes.AutoSize = True
+        Me.chkCostCentres.Text = "Use Cost Centres"
+        Me.chkCostCentres.AutoSize = True
+        Me.chkTraderExciseDetails.Text = "Trader Excise Details"
+        Me.chkTraderExciseDetails.AutoSize = True
+        Me.splblBehaviour.Text = "Behaviour"
+        Me.splblBehaviour.AutoSize = True
+        Me.chkNegativeBalance.Text = "Allow Negative Balance"
+        Me.chkNegativeBalance.AutoSize = True
+        Me.chkIgnorePhyDiff.Text = "Ignore Differences due to Physical Counting"
+        Me.chkIgnorePhyDiff.AutoSize = True
+        Me.chkSalesAsMfg.Text = "Treat Sales as Manufactured"
+        Me.chkSalesAsMfg.AutoSize = True
+        Me.chkPurchaseAsConsumed.Text = "Treat Purchases as Consumed"
+        Me.chkPurchaseAsConsumed.AutoSize = True
+        Me.chkRejectionsAsScrap.Text = "Treat Rejections as Scrap"
+        Me.chkRejectionsAsScrap.AutoSize = True
+        Me.chkItemIsNotDiscountable.Text = "Item is not Discountable"
+        Me.chkItemIsNotDiscountable.AutoSize = True
+        Me.chkAllowCommission.Text = "Allow Commission"
+        Me.chkAllowCommission.AutoSize = True
+        Me.chkIsNonReturnable.Text = "Non-returnable"
+        Me.chkIsNonReturnable.AutoSize = True
+        Me.chkIsInactive.Text = "Inactive"
+        Me.chkIsInactive.AutoSize = True
+        Me.chkUseForExciseManufacturing.Text = "Use for Excise Manufacturing"
+        Me.chkUseForExciseManufacturing.AutoSize = True
+        Me.lblExMfgItemName.Text = "Item Name"
+        Me.lblExMfgItemName.AutoSize = True
+        Me.lblTypeOfItem.Text = "Type of Item"
+        Me.lblTypeOfItem.AutoSize = True
+        Me.lblExMfgAbetment.Text = "Abetment %"
+        Me.lblExMfgAbetment.AutoSize = True
+        Me.lblExMfgIdentificationMark.Text = "Identification Mark"
+        Me.lblExMfgIdentificationMark.AutoSize = True
+        Me.lblExMfgAvgContentPerPkg.Text = "Average Content per Package"
+        Me.lblExMfgAvgContentPerPkg.AutoSize = True
+        Me.cmdOpenAttachments.Text = "Open Attachments"
+        Me.cmdOpenAttachments.AutoSize = True
+        Me.seplblReorderLevel.Text = "Reorder Level"
+        Me.seplblReorderLevel.AutoSize = True
+        Me.lblReorderPriority.Text = "Priority"
+        Me.lblReorderPriority.AutoSize = True
+        Me.lblConsumptionOfLast.Text = "Consumption of Last"
+        Me.lblConsumptionOfLast.AutoSize = True
+        Me.lblConsumptionPeriod.Text = "Consumption Period"
+        Me.lblConsumptionPeriod.AutoSize = True
+        Me.lblReorderRoundingMethod.Text = "Rounding Method"
+        Me.lblReorderRoundingMethod.AutoSize = True
+        Me.lblReorderRoundingLimit.Text = "Rounding Limit"
+        Me.lblReorderRoundingLimit.AutoSize = True
+        Me.lblReorderQty.Text = "Reorder Quantity"
+        Me.lblReorderQty.AutoSize = True
+        Me.seplblMinimumOrder.Text = "Minimum Order"
+        Me.seplblMinimumOrder.AutoSize = True
+        Me.lblMinOrderPriority.Text = "Priority"
+        Me.lblMinOrderPriority.AutoSize = True
+        Me.lblMOConsumptionOfLast.Text = "Consumption of Last"
+        Me.lblMOConsumptionOfLast.AutoSize = True
+        Me.lblMOConsumptionPeriod.Text = "Consumption Period"
+        Me.lblMOConsumptionPeriod.AutoSize = True
+        Me.lblMinOrderRoundingMethod.Text = "Rounding Method"
+        Me.lblMinOrderRoundingMethod.AutoSize = True
+        Me.lblMinOrderRoundingLimit.Text = "Rounding Limit"
+        Me.lblMinOrderRoundingLimit.AutoSize = True
+        Me.lblMinimumQty.Text = "Minimum Quantity"
+        Me.lblMinimumQty.AutoSize = True
+        Me.txtName.Width = 250
+        Me.txtPartNo.Width = 250
+        Me.txtModel.Width = 250
+        Me.cboSupplier.Width = 250
+        Me.txtSupplierItemName.Width = 250
+        Me.cboBrand.Width = 250
+        Me.cboManufacturer.Width = 250
+        Me.txtDesc.Width = 250
+        Me.txtRemarks.Width = 250
+        Me.cboWarranty.Width = 250
+        Me.cmbUnits.Width = 250
+        Me.cmbAltUnit.Width = 250
+        Me.cmbCategory.Width = 250
+        Me.cmbUnder.Width = 250
+        Me.cmbCostMethod.Width = 250
+        Me.txtExMfgItemName.Width = 250
+        Me.cboTypeOfItem.Width = 250
+        '
+        'frmStkItem
+        '
+        Me.Name = "frmStkItem"
+        Me.Text = "Stock Item"
+        Me.Controls.Add(Me.TabControl1)
     End Sub
 
     Private WithEvents txtDummy1 As Landevel.UI.XpTextBox

@@ -419,6 +419,11 @@ Partial Public Class frmStkItem
 
 #Region " chkBoM_Click "
     Private Sub chkBoM_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkBoM.Click
+        If Not chkBoM.Checked Then Return
+        Dim f As New frmBOM
+        f.FillBoM(stockItem)
+        f.ShowDialog(Me)
+        f.GetBoM(stockItem)
     End Sub
 #End Region
 
@@ -441,6 +446,11 @@ Partial Public Class frmStkItem
 
 #Region " chkSetStdRate_Click "
     Private Sub chkSetStdRate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkSetStdRate.Click
+        If Not chkSetStdRate.Checked Then Return
+        Dim f As New frmStandardRate
+        f.FillStdRates(stockItem)
+        f.ShowDialog(Me)
+        f.GetStdRates(stockItem)
     End Sub
 #End Region
 
@@ -466,6 +476,11 @@ Partial Public Class frmStkItem
 #Region "chkSpecifyDefaultLedgers_Click"
 
     Private Sub chkSpecifyDefaultLedgers_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkSpecifyDefaultLedgers.Click
+        If Not chkSpecifyDefaultLedgers.Checked Then Return
+        Dim f As New frmDefaultLedgers
+        f.FillDefaultLedger(stockItem)
+        f.ShowDialog(Me)
+        f.GetDefaultLedger(stockItem)
     End Sub
 
 #End Region
@@ -550,7 +565,20 @@ Partial Public Class frmStkItem
 #Region "txtQuantity_ProcessTabKey "
 
     Private Sub txtQuantity_ProcessTabKey(ByVal forward As Boolean) Handles txtQuantity.ProcessTabKey
-     End Sub
+        If Not forward OrElse Val(txtQuantity.Text) = 0 Then Return
+        If chkMaintainBatch.Checked Then
+            Dim f As New frmItemAllocation
+            f.StockItem = stockItem
+            f.Quantity = CDec(Val(txtQuantity.Text))
+            f.Rate = CDec(Val(txtOpRate.Text))
+            f.HasBatch = True
+            f.ExpiryDate = chkExpiryDate.Checked
+            f.MfgDate = chkTrackMfgDate.Checked
+            f.ShowDialog(Me)
+        End If
+        If chkTrackSerialNumbers.Checked Then ShowSerialNoDetails()
+        If cmbUnit2.Text <> "" Then showExtraUnitsOpeningBalance()
+    End Sub
 
 #End Region
 
@@ -1258,7 +1286,10 @@ Partial Public Class frmStkItem
 
 #Region " ShowSerialNoDetails "
     Private Function ShowSerialNoDetails() As Boolean
-
+        Dim f As New frmSerialNo
+        f.Qty = CInt(Val(txtQuantity.Text))
+        f.ItemName = txtName.Text
+        Return f.ShowDialog(Me) = DialogResult.OK
     End Function
 #End Region
 
@@ -1271,7 +1302,12 @@ Partial Public Class frmStkItem
 
 #Region " showExtraUnitsOpeningBalance "
     Private Function showExtraUnitsOpeningBalance() As Boolean
-
+        Dim BA As IStockItemBatchAllocation = stockItem.CreateBatchAllocationsRow()
+        Dim f As New frmOpeningBalanceOfExtraUnits(BA, stockItem)
+        If BA IsNot Nothing Then f.SetData()
+        f.ShowDialog(Me)
+        If BA IsNot Nothing Then f.GetData(BA)
+        Return True
     End Function
 #End Region
 

@@ -1,0 +1,130 @@
+Imports System.Reflection
+Imports BELMEVEL
+Imports BELMEVEL.UI
+
+''' <summary>The stock item screen's fields and the sub-dialogs it opens (013 frmStkItem) on HomeCo.</summary>
+<Collection("Company")>
+Public Class StockItemDialogsTests
+    Private ReadOnly db As CompanyDatabaseFixture
+    Private Const Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
+
+    Public Sub New(ByVal fixture As CompanyDatabaseFixture)
+        db = fixture
+    End Sub
+
+    ''' <summary>Opens the stock item screen for a new item, runs act on it and closes it.</summary>
+    Private Shared Sub WithNewItem(ByVal act As Action(Of Form))
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            main.Show()
+            Application.DoEvents()
+            Call New BELMEVEL.Masters.MasterFactory().Show(WID.Masters.Inventory.StockItems)
+            Dim item As Form = main.MdiChildren.Single(Function(f) f.GetType().Name = "frmStkItem")
+            item.GetType().GetMethod("ProcessCmdKey", Flags).Invoke(item, New Object() {New Message, Keys.Alt Or Keys.C})
+            act(item)
+        Finally
+            main.Hide()
+            main.Dispose()
+        End Try
+    End Sub
+
+    Private Shared Function Field(ByVal owner As Object, ByVal name As String) As Object
+        Dim p As PropertyInfo = owner.GetType().GetProperty(name, Flags Or BindingFlags.DeclaredOnly)
+        If p IsNot Nothing Then Return p.GetValue(owner)
+        Return owner.GetType().GetField(name, Flags).GetValue(owner)
+    End Function
+
+    ''' <summary>Calls the screen's handler while a timer hands each dialog that opens to onDialog and closes it; returns the dialogs' types.</summary>
+    Private Shared Function DialogsOpenedBy(ByVal owner As Form, ByVal handler As String, ByVal args() As Object, Optional ByVal onDialog As Action(Of Form) = Nothing) As List(Of String)
+        Dim seen As New List(Of Form)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim dlg As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                               If dlg Is Nothing OrElse seen.Contains(dlg) Then Return
+                               seen.Add(dlg)
+                               t.Stop()
+                               If onDialog IsNot Nothing Then onDialog(dlg)
+                               dlg.Close()
+                               t.Start()
+                           End Sub
+        t.Start()
+        Try
+            owner.GetType().GetMethod(handler, Flags).Invoke(owner, args)
+        Finally
+            t.Dispose()
+        End Try
+        Return seen.Select(Function(f) f.GetType().Name).ToList()
+    End Function
+
+    <Fact>
+    Public Sub StockItemScreenLabelsItsFieldsOnItsPages()
+        WithNewItem(Sub(item)
+                        Dim tabs As TabControl = CType(Field(item, "TabControl1"), TabControl)
+                        Assert.True(tabs.Visible)
+                        Assert.Equal(New String() {"General", "Advanced", "Excise Manufacturing"}, tabs.TabPages.Cast(Of TabPage)().Select(Function(p) p.Text).ToArray())
+                        Dim left As TableLayoutPanel = CType(Field(item, "tblGeneralLeft"), TableLayoutPanel)
+                        For Each pair As String() In {New String() {"lblName", "txtName", "Name"}, New String() {"lblPartNo", "txtPartNo", "Part No."}, New String() {"lblDesc", "txtDesc", "Description"}}
+                            Dim lbl As Control = CType(Field(item, pair(0)), Control), ed As Control = CType(Field(item, pair(1)), Control)
+                            Assert.Equal(pair(2), lbl.Text)
+                            Assert.Same(left, lbl.Parent)
+                            Assert.Same(left, ed.Parent)
+                            Assert.Equal(left.GetRow(lbl), left.GetRow(ed))
+                        Next
+                        Assert.Equal("Set Components (BOM)", CType(Field(item, "chkBoM"), Control).Text)
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BillOfMaterialsOpensFromItsOption()
+        WithNewItem(Sub(item)
+                        Dim grids As Integer = 0
+                        CType(Field(item, "chkBoM"), CheckBox).Checked = True
+                        Dim opened = DialogsOpenedBy(item, "chkBoM_Click", New Object() {Nothing, EventArgs.Empty}, Sub(d) grids = d.Controls.OfType(Of GridExtensions.DataEntryGrid)().Count())
+                        Assert.Equal(New String() {"frmBOM"}, opened.ToArray())
+                        Assert.Equal(2, grids)
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub StandardRatesAndDefaultLedgersOpenFromTheirOptions()
+        WithNewItem(Sub(item)
+                        CType(Field(item, "chkSetStdRate"), CheckBox).Checked = True
+                        Assert.Equal(New String() {"frmStandardRate"}, DialogsOpenedBy(item, "chkSetStdRate_Click", New Object() {Nothing, EventArgs.Empty}).ToArray())
+                        CType(Field(item, "chkSpecifyDefaultLedgers"), CheckBox).Checked = True
+                        Assert.Equal(New String() {"frmDefaultLedgers"}, DialogsOpenedBy(item, "chkSpecifyDefaultLedgers_Click", New Object() {Nothing, EventArgs.Empty}).ToArray())
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OpeningQuantityOpensAllocationSerialNumbersAndExtraUnits()
+        WithNewItem(Sub(item)
+                        CType(Field(item, "txtQuantity"), Control).Text = "3"
+                        CType(Field(item, "chkMaintainBatch"), CheckBox).Checked = True
+                        CType(Field(item, "chkTrackSerialNumbers"), CheckBox).Checked = True
+                        CType(Field(item, "cmbUnit2"), Control).Text = "Box"
+                        Dim opened = DialogsOpenedBy(item, "txtQuantity_ProcessTabKey", New Object() {True})
+                        Assert.Equal(New String() {"frmItemAllocation", "frmSerialNo", "frmOpeningBalanceOfExtraUnits"}, opened.ToArray())
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SerialNumbersAreAutoGeneratedIntoTheGrid()
+        WithNewItem(Sub(item)
+                        CType(Field(item, "txtQuantity"), Control).Text = "3"
+                        CType(Field(item, "chkTrackSerialNumbers"), CheckBox).Checked = True
+                        Dim numbers As New List(Of String)
+                        DialogsOpenedBy(item, "ShowSerialNoDetails", New Object() {},
+                                        Sub(serial)
+                                            Dim gen = DialogsOpenedBy(serial, "AutoGenerateSerialNumbersMenuItem_Click", New Object() {Nothing, EventArgs.Empty},
+                                                                      Sub(auto)
+                                                                          Assert.Equal("3", CType(Field(auto, "txtCount"), Control).Text)
+                                                                          CType(Field(auto, "txtSerialNumber"), Control).Text = "SN008"
+                                                                      End Sub)
+                                            Assert.Equal(New String() {"frmAutoGenerateSerialNumber"}, gen.ToArray())
+                                            Dim grd As GridExtensions.DataEntryGrid = CType(Field(serial, "grd"), GridExtensions.DataEntryGrid)
+                                            For r As Integer = 1 To 3 : numbers.Add(grd(r, 2).Text) : Next
+                                        End Sub)
+                        Assert.Equal(New String() {"SN008", "SN009", "SN010"}, numbers.ToArray())
+                    End Sub)
+    End Sub
+End Class
