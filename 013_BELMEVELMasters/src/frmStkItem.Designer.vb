@@ -643,7 +643,6 @@ Partial Class frmStkItem
         '
         Me.tblGeneralMain.ColumnCount = 4
         Me.tblGeneralMain.AutoSize = True
-        Me.tblGeneralMain.Dock = System.Windows.Forms.DockStyle.Fill
         Me.pageGeneral.Controls.Add(Me.tblGeneralMain)
         Me.Panel2.AutoSize = True
         Me.Panel2.Controls.Add(Me.tblGeneralLeft)
@@ -736,7 +735,6 @@ Partial Class frmStkItem
         '
         Me.tblAdvancedMain.ColumnCount = 2
         Me.tblAdvancedMain.AutoSize = True
-        Me.tblAdvancedMain.Dock = System.Windows.Forms.DockStyle.Fill
         Me.pageAdvanced.Controls.Add(Me.tblAdvancedMain)
         Me.tblAdvancedMain.Controls.Add(Me.tblAdvancedLeft, 0, 0)
         Me.tblAdvancedMain.Controls.Add(Me.tblAdvancedRight, 1, 0)
