@@ -1156,7 +1156,7 @@ Imports TPPIAPI
     ''' Deletes the item after setting its State to marked for Deletion
     ''' </summary>
     Public Overrides Sub Delete()
-
+        ExecuteIDCommand(CommandOperation.DeleteByKey)
     End Sub
     ''' <summary>
     ''' Saves the item

@@ -936,7 +936,7 @@ Partial Public Class frmStkItem
 #Region " DeleteEntry "
 
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
-
+        stockItem.Delete()
     End Sub
 
 #End Region

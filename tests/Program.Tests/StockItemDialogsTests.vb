@@ -127,4 +127,31 @@ Public Class StockItemDialogsTests
                         Assert.Equal(New String() {"SN008", "SN009", "SN010"}, numbers.ToArray())
                     End Sub)
     End Sub
+
+    <Fact>
+    Public Sub StockItemScreenAltersAndDeletesTheSavedItem()
+        WithNewItem(Sub(item)
+                        Dim press = Sub(k As Keys) item.GetType().GetMethod("ProcessCmdKey", Flags).Invoke(item, New Object() {New Message, k})
+                        Dim rows As Func(Of String, Integer) = Function(d) db.Query("HomeCo", "SELECT ID FROM tblStockItem WHERE Name = 'Brass Nut' AND Description = '" & d & "'").Rows.Count
+                        CType(Field(item, "txtName"), Control).Text = "Brass Nut"
+                        CType(Field(item, "txtDesc"), Control).Text = "M6"
+                        press(Keys.Control Or Keys.A)
+                        CType(Field(item, "txtDesc"), Control).Text = "M8"
+                        press(Keys.Control Or Keys.A)
+                        Assert.Equal(0, rows("M6"))
+                        Assert.Equal(1, rows("M8"))
+                        Dim t As New Timer With {.Interval = 100}
+                        AddHandler t.Tick, Sub()
+                                               Dim q As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
+                                               If q IsNot Nothing Then q.DialogResult = DialogResult.Yes
+                                           End Sub
+                        t.Start()
+                        Try
+                            press(Keys.Alt Or Keys.D)
+                        Finally
+                            t.Dispose()
+                        End Try
+                        Assert.Equal(0, rows("M8"))
+                    End Sub)
+    End Sub
 End Class
