@@ -910,6 +910,9 @@ Partial Public Class frmStkItem
         stockItem.PartNumber = txtPartNo.Text
         stockItem.Description = txtDesc.Text
         stockItem.Remarks = txtRemarks.Text
+        stockItem.OpeningBalance = CDec(Val(txtQuantity.Text))
+        stockItem.OpeningRate = CDec(Val(txtOpRate.Text))
+        stockItem.OpeningValue = CDec(Val(txtRateValue.Text))
         stockItem.Save()
         LastSavedRecordID = stockItem.PrimaryKey
         Return True

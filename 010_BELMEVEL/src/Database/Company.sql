@@ -1048,3 +1048,10 @@ ALTER TABLE tblStockItem ADD Description nvarchar(255) NULL
 GO
 ALTER TABLE tblStockItem ADD Remarks nvarchar(255) NULL
 GO
+-- 013 M3 stock item (s6stock): the opening balance (quantity, rate, value) saved with the item.
+ALTER TABLE tblStockItem ADD Openingbalance decimal(18,4) NULL
+GO
+ALTER TABLE tblStockItem ADD Openingrate decimal(18,4) NULL
+GO
+ALTER TABLE tblStockItem ADD Openingvalue decimal(18,4) NULL
+GO
