@@ -609,7 +609,7 @@ Public Class StockItemView
     ''' Retrieves a StockItem entity corresponding to the ID of the entity specified.
     ''' </summary>
     Public Overrides Function GetByPrimaryKey(ByVal id As Integer) As IBaseEntity Implements IStockItemView.GetByPrimaryKey
-        Return Nothing
+        Return BaseGetByPrimaryKey(id)
     End Function
 
     ''' <summary>
@@ -623,7 +623,7 @@ Public Class StockItemView
 
 #Region "Protected Functions"
     Protected Overrides Function GetEntityFromDataRow(ByVal row As DataRow) As IBaseEntity
-        Return Nothing
+        Return New StockItem(Me, row)
     End Function
 #End Region
 

@@ -15,7 +15,7 @@ Imports TPPIAPI
     Implements IStockItem
 
     Sub New(ByVal _view As StockItemView, ByVal row As DataRow)
-        MyBase.New(_view)
+        MyBase.New(_view, row)
     End Sub
 
     Sub New(ByVal _view As StockItemView)

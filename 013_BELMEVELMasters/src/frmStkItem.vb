@@ -132,8 +132,22 @@ Partial Public Class frmStkItem
         Catch ex As Exception
         End Try
 
+        ' A screen opened on a saved item (MasterFactory.Show with its ID) shows that item to alter.
+        If ID IsNot Nothing AndAlso Val(ID) <> 0 Then ShowStockItem(CInt(ID))
     End Sub
 #End Region
+
+    ''' <summary>Puts the saved item id on the screen; a save then alters it.</summary>
+    Private Sub ShowStockItem(ByVal id As Integer)
+        stockItem = CType(New StockItemView().GetByPrimaryKey(id), API.IStockItem)
+        txtName.Text = stockItem.Name & ""
+        txtPartNo.Text = stockItem.PartNumber & ""
+        txtDesc.Text = stockItem.Description & ""
+        txtRemarks.Text = stockItem.Remarks & ""
+        txtQuantity.Text = CStr(stockItem.OpeningBalance)
+        txtOpRate.Text = CStr(stockItem.OpeningRate)
+        txtRateValue.Text = CStr(stockItem.OpeningValue)
+    End Sub
 
     ''' <summary>
     ''' Creates an up/down navigator for each field and places it in the named table at (column,

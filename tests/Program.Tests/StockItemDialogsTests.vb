@@ -167,4 +167,22 @@ Public Class StockItemDialogsTests
                         Assert.Equal(New Decimal() {12D, 2.5D, 30D}, row.ItemArray.Select(Function(v) CDec(v)).ToArray())
                     End Sub)
     End Sub
+
+    <Fact>
+    Public Sub SavedItemOpensForAlteringAndItsChangesAreSaved()
+        WithNewItem(Sub(item)
+                        Dim press = Sub(f As Form, k As Keys) f.GetType().GetMethod("ProcessCmdKey", Flags).Invoke(f, New Object() {New Message, k})
+                        CType(Field(item, "txtName"), Control).Text = "Zinc Sheet"
+                        CType(Field(item, "txtRemarks"), Control).Text = "thin"
+                        press(item, Keys.Control Or Keys.A)
+                        item.Close()
+                        Dim id As Integer = CInt(db.Query("HomeCo", "SELECT ID FROM tblStockItem WHERE Name = 'Zinc Sheet'").Rows(0)(0))
+                        Call New BELMEVEL.Masters.MasterFactory().Show(WID.Masters.Inventory.StockItems, eSaveModeType.Alter, id)
+                        Dim again As Form = MDIMain.DefInstance.MdiChildren.Single(Function(f) f.GetType().Name = "frmStkItem")
+                        Assert.Equal("thin", CType(Field(again, "txtRemarks"), Control).Text)
+                        CType(Field(again, "txtRemarks"), Control).Text = "thick"
+                        press(again, Keys.Control Or Keys.A)
+                        Assert.Equal(New Object() {id, "thick"}, db.Query("HomeCo", "SELECT ID, Remarks FROM tblStockItem WHERE Name = 'Zinc Sheet'").Rows.Cast(Of DataRow)().Single().ItemArray.Select(Function(v) If(TypeOf v Is String, v, CObj(CInt(v)))).ToArray())
+                    End Sub)
+    End Sub
 End Class
