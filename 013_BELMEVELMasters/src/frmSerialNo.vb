@@ -25,7 +25,9 @@ Friend Class frmSerialNo
 
 #Region "Grid"
     Private Sub GridLoad()
-
+        grd.ColCount = eCOL.Name
+        grd.RowCount = Math.Max(Qty, iStartRow)
+        grd(0, eCOL.Name).Text = "Serial No."
     End Sub
 #End Region
 
@@ -74,8 +76,8 @@ Friend Class frmSerialNo
 
 #Region "Event Handlers"
 
-    Private Sub frmSerialNo_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-
+    Private Sub frmSerialNo_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        GridLoad()
 
     End Sub
 

@@ -1321,6 +1321,8 @@ Partial Public Class frmStkItem
     Private Function showExtraUnitsOpeningBalance() As Boolean
         Dim BA As IStockItemBatchAllocation = stockItem.CreateBatchAllocationsRow()
         Dim f As New frmOpeningBalanceOfExtraUnits(BA, stockItem)
+        f.lblUnit2.Text = cmbUnit2.Text
+        f.lblUnit3.Text = cmbUnit3.Text
         If BA IsNot Nothing Then f.SetData()
         f.ShowDialog(Me)
         If BA IsNot Nothing Then f.GetData(BA)

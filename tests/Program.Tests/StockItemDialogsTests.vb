@@ -102,8 +102,10 @@ Public Class StockItemDialogsTests
                         CType(Field(item, "chkMaintainBatch"), CheckBox).Checked = True
                         CType(Field(item, "chkTrackSerialNumbers"), CheckBox).Checked = True
                         CType(Field(item, "cmbUnit2"), Control).Text = "Box"
-                        Dim opened = DialogsOpenedBy(item, "txtQuantity_ProcessTabKey", New Object() {True})
+                        Dim unitLabel As String = Nothing
+                        Dim opened = DialogsOpenedBy(item, "txtQuantity_ProcessTabKey", New Object() {True}, Sub(d) If d.GetType().Name = "frmOpeningBalanceOfExtraUnits" Then unitLabel = CType(Field(d, "lblUnit2"), Control).Text)
                         Assert.Equal(New String() {"frmItemAllocation", "frmSerialNo", "frmOpeningBalanceOfExtraUnits"}, opened.ToArray())
+                        Assert.Equal("Box", unitLabel)
                     End Sub)
     End Sub
 
@@ -115,6 +117,7 @@ Public Class StockItemDialogsTests
                         Dim numbers As New List(Of String)
                         DialogsOpenedBy(item, "ShowSerialNoDetails", New Object() {},
                                         Sub(serial)
+                                            Assert.Equal(3, CType(Field(serial, "grd"), GridExtensions.DataEntryGrid).RowCount)
                                             Dim gen = DialogsOpenedBy(serial, "AutoGenerateSerialNumbersMenuItem_Click", New Object() {Nothing, EventArgs.Empty},
                                                                       Sub(auto)
                                                                           Assert.Equal("3", CType(Field(auto, "txtCount"), Control).Text)
