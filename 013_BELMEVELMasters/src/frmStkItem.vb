@@ -147,6 +147,13 @@ Partial Public Class frmStkItem
         txtQuantity.Text = CStr(stockItem.OpeningBalance)
         txtOpRate.Text = CStr(stockItem.OpeningRate)
         txtRateValue.Text = CStr(stockItem.OpeningValue)
+        chkMaintainBatch.Checked = stockItem.MaintainBatches
+        chkExpiryDate.Checked = stockItem.ExpiryDates
+        chkTrackMfgDate.Checked = stockItem.TrackDateOfMfg
+        chkBoM.Checked = stockItem.IsSetComponents
+        chkSetStdRate.Checked = stockItem.IsStandardRates
+        chkSpecifyDefaultLedgers.Checked = stockItem.IsDefaultLedgers
+        chkTrackSerialNumbers.Checked = stockItem.TrackSerialNumbers
     End Sub
 
     ''' <summary>
@@ -927,6 +934,13 @@ Partial Public Class frmStkItem
         stockItem.OpeningBalance = CDec(Val(txtQuantity.Text))
         stockItem.OpeningRate = CDec(Val(txtOpRate.Text))
         stockItem.OpeningValue = CDec(Val(txtRateValue.Text))
+        stockItem.MaintainBatches = chkMaintainBatch.Checked
+        stockItem.ExpiryDates = chkExpiryDate.Checked
+        stockItem.TrackDateOfMfg = chkTrackMfgDate.Checked
+        stockItem.IsSetComponents = chkBoM.Checked
+        stockItem.IsStandardRates = chkSetStdRate.Checked
+        stockItem.IsDefaultLedgers = chkSpecifyDefaultLedgers.Checked
+        stockItem.TrackSerialNumbers = chkTrackSerialNumbers.Checked
         stockItem.Save()
         LastSavedRecordID = stockItem.PrimaryKey
         Return True

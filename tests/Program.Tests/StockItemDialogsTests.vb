@@ -188,4 +188,21 @@ Public Class StockItemDialogsTests
                         Assert.Equal(New Object() {id, "thick"}, db.Query("HomeCo", "SELECT ID, Remarks FROM tblStockItem WHERE Name = 'Zinc Sheet'").Rows.Cast(Of DataRow)().Single().ItemArray.Select(Function(v) If(TypeOf v Is String, v, CObj(CInt(v)))).ToArray())
                     End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ItemOptionsAreSavedAndShownWhenTheItemIsOpenedAgain()
+        WithNewItem(Sub(item)
+                        CType(Field(item, "txtName"), Control).Text = "Lead Pipe"
+                        CType(Field(item, "chkSetStdRate"), CheckBox).Checked = True
+                        CType(Field(item, "chkTrackSerialNumbers"), CheckBox).Checked = True
+                        item.GetType().GetMethod("ProcessCmdKey", Flags).Invoke(item, New Object() {New Message, Keys.Control Or Keys.A})
+                        item.Close()
+                        Dim row As DataRow = db.Query("HomeCo", "SELECT ID, Isstandardrates, TrackSerialNumbers, Maintainbatches FROM tblStockItem WHERE Name = 'Lead Pipe'").Rows(0)
+                        Assert.Equal(New Boolean() {True, True, False}, row.ItemArray.Skip(1).Select(Function(v) CBool(v)).ToArray())
+                        Call New BELMEVEL.Masters.MasterFactory().Show(WID.Masters.Inventory.StockItems, eSaveModeType.Alter, CInt(row(0)))
+                        Dim again As Form = MDIMain.DefInstance.MdiChildren.Single(Function(f) f.GetType().Name = "frmStkItem")
+                        Assert.True(CType(Field(again, "chkSetStdRate"), CheckBox).Checked)
+                        Assert.False(CType(Field(again, "chkMaintainBatch"), CheckBox).Checked)
+                    End Sub)
+    End Sub
 End Class

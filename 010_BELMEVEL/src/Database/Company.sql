@@ -1048,10 +1048,24 @@ ALTER TABLE tblStockItem ADD Description nvarchar(255) NULL
 GO
 ALTER TABLE tblStockItem ADD Remarks nvarchar(255) NULL
 GO
--- 013 M3 stock item (s6stock): the opening balance (quantity, rate, value) saved with the item.
+-- 013 M3 stock item (s6stock): the opening balance (quantity, rate, value) and the options saved with the item.
 ALTER TABLE tblStockItem ADD Openingbalance decimal(18,4) NULL
 GO
 ALTER TABLE tblStockItem ADD Openingrate decimal(18,4) NULL
 GO
 ALTER TABLE tblStockItem ADD Openingvalue decimal(18,4) NULL
+GO
+ALTER TABLE tblStockItem ADD Maintainbatches bit NULL
+GO
+ALTER TABLE tblStockItem ADD Expirydates bit NULL
+GO
+ALTER TABLE tblStockItem ADD Trackdateofmfg bit NULL
+GO
+ALTER TABLE tblStockItem ADD Maintaincomponents bit NULL
+GO
+ALTER TABLE tblStockItem ADD Isstandardrates bit NULL
+GO
+ALTER TABLE tblStockItem ADD Isdefaultledgers bit NULL
+GO
+ALTER TABLE tblStockItem ADD TrackSerialNumbers bit NULL
 GO
