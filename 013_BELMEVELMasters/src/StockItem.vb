@@ -15,7 +15,7 @@ Imports TPPIAPI
     Implements IStockItem
 
     Sub New(ByVal _view As StockItemView, ByVal row As DataRow)
-        MyBase.New(_view)
+        MyBase.New(_view, row)
     End Sub
 
     Sub New(ByVal _view As StockItemView)
@@ -1156,7 +1156,7 @@ Imports TPPIAPI
     ''' Deletes the item after setting its State to marked for Deletion
     ''' </summary>
     Public Overrides Sub Delete()
-
+        ExecuteIDCommand(CommandOperation.DeleteByKey)
     End Sub
     ''' <summary>
     ''' Saves the item

@@ -132,8 +132,29 @@ Partial Public Class frmStkItem
         Catch ex As Exception
         End Try
 
+        ' A screen opened on a saved item (MasterFactory.Show with its ID) shows that item to alter.
+        If ID IsNot Nothing AndAlso Val(ID) <> 0 Then ShowStockItem(CInt(ID))
     End Sub
 #End Region
+
+    ''' <summary>Puts the saved item id on the screen; a save then alters it.</summary>
+    Private Sub ShowStockItem(ByVal id As Integer)
+        stockItem = CType(New StockItemView().GetByPrimaryKey(id), API.IStockItem)
+        txtName.Text = stockItem.Name & ""
+        txtPartNo.Text = stockItem.PartNumber & ""
+        txtDesc.Text = stockItem.Description & ""
+        txtRemarks.Text = stockItem.Remarks & ""
+        txtQuantity.Text = CStr(stockItem.OpeningBalance)
+        txtOpRate.Text = CStr(stockItem.OpeningRate)
+        txtRateValue.Text = CStr(stockItem.OpeningValue)
+        chkMaintainBatch.Checked = stockItem.MaintainBatches
+        chkExpiryDate.Checked = stockItem.ExpiryDates
+        chkTrackMfgDate.Checked = stockItem.TrackDateOfMfg
+        chkBoM.Checked = stockItem.IsSetComponents
+        chkSetStdRate.Checked = stockItem.IsStandardRates
+        chkSpecifyDefaultLedgers.Checked = stockItem.IsDefaultLedgers
+        chkTrackSerialNumbers.Checked = stockItem.TrackSerialNumbers
+    End Sub
 
     ''' <summary>
     ''' Creates an up/down navigator for each field and places it in the named table at (column,
@@ -419,6 +440,11 @@ Partial Public Class frmStkItem
 
 #Region " chkBoM_Click "
     Private Sub chkBoM_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkBoM.Click
+        If Not chkBoM.Checked Then Return
+        Dim f As New frmBOM
+        f.FillBoM(stockItem)
+        f.ShowDialog(Me)
+        f.GetBoM(stockItem)
     End Sub
 #End Region
 
@@ -441,6 +467,11 @@ Partial Public Class frmStkItem
 
 #Region " chkSetStdRate_Click "
     Private Sub chkSetStdRate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkSetStdRate.Click
+        If Not chkSetStdRate.Checked Then Return
+        Dim f As New frmStandardRate
+        f.FillStdRates(stockItem)
+        f.ShowDialog(Me)
+        f.GetStdRates(stockItem)
     End Sub
 #End Region
 
@@ -466,6 +497,11 @@ Partial Public Class frmStkItem
 #Region "chkSpecifyDefaultLedgers_Click"
 
     Private Sub chkSpecifyDefaultLedgers_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkSpecifyDefaultLedgers.Click
+        If Not chkSpecifyDefaultLedgers.Checked Then Return
+        Dim f As New frmDefaultLedgers
+        f.FillDefaultLedger(stockItem)
+        f.ShowDialog(Me)
+        f.GetDefaultLedger(stockItem)
     End Sub
 
 #End Region
@@ -550,7 +586,20 @@ Partial Public Class frmStkItem
 #Region "txtQuantity_ProcessTabKey "
 
     Private Sub txtQuantity_ProcessTabKey(ByVal forward As Boolean) Handles txtQuantity.ProcessTabKey
-     End Sub
+        If Not forward OrElse Val(txtQuantity.Text) = 0 Then Return
+        If chkMaintainBatch.Checked Then
+            Dim f As New frmItemAllocation
+            f.StockItem = stockItem
+            f.Quantity = CDec(Val(txtQuantity.Text))
+            f.Rate = CDec(Val(txtOpRate.Text))
+            f.HasBatch = True
+            f.ExpiryDate = chkExpiryDate.Checked
+            f.MfgDate = chkTrackMfgDate.Checked
+            f.ShowDialog(Me)
+        End If
+        If chkTrackSerialNumbers.Checked Then ShowSerialNoDetails()
+        If cmbUnit2.Text <> "" Then showExtraUnitsOpeningBalance()
+    End Sub
 
 #End Region
 
@@ -882,6 +931,16 @@ Partial Public Class frmStkItem
         stockItem.PartNumber = txtPartNo.Text
         stockItem.Description = txtDesc.Text
         stockItem.Remarks = txtRemarks.Text
+        stockItem.OpeningBalance = CDec(Val(txtQuantity.Text))
+        stockItem.OpeningRate = CDec(Val(txtOpRate.Text))
+        stockItem.OpeningValue = CDec(Val(txtRateValue.Text))
+        stockItem.MaintainBatches = chkMaintainBatch.Checked
+        stockItem.ExpiryDates = chkExpiryDate.Checked
+        stockItem.TrackDateOfMfg = chkTrackMfgDate.Checked
+        stockItem.IsSetComponents = chkBoM.Checked
+        stockItem.IsStandardRates = chkSetStdRate.Checked
+        stockItem.IsDefaultLedgers = chkSpecifyDefaultLedgers.Checked
+        stockItem.TrackSerialNumbers = chkTrackSerialNumbers.Checked
         stockItem.Save()
         LastSavedRecordID = stockItem.PrimaryKey
         Return True
@@ -908,7 +967,7 @@ Partial Public Class frmStkItem
 #Region " DeleteEntry "
 
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
-
+        stockItem.Delete()
     End Sub
 
 #End Region
@@ -1258,7 +1317,10 @@ Partial Public Class frmStkItem
 
 #Region " ShowSerialNoDetails "
     Private Function ShowSerialNoDetails() As Boolean
-
+        Dim f As New frmSerialNo
+        f.Qty = CInt(Val(txtQuantity.Text))
+        f.ItemName = txtName.Text
+        Return f.ShowDialog(Me) = DialogResult.OK
     End Function
 #End Region
 
@@ -1271,7 +1333,14 @@ Partial Public Class frmStkItem
 
 #Region " showExtraUnitsOpeningBalance "
     Private Function showExtraUnitsOpeningBalance() As Boolean
-
+        Dim BA As IStockItemBatchAllocation = stockItem.CreateBatchAllocationsRow()
+        Dim f As New frmOpeningBalanceOfExtraUnits(BA, stockItem)
+        f.lblUnit2.Text = cmbUnit2.Text
+        f.lblUnit3.Text = cmbUnit3.Text
+        If BA IsNot Nothing Then f.SetData()
+        f.ShowDialog(Me)
+        If BA IsNot Nothing Then f.GetData(BA)
+        Return True
     End Function
 #End Region
 

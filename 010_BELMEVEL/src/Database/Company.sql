@@ -1184,7 +1184,9 @@ CREATE TABLE ItemAttribute (
 )
 GO
 
--- ============================================================================
+-- =====================================================================
+GO
+
 GO
 
 -- 013 small masters (set M12/M13): brands' and manufacturers' descriptions (013 Brand,
@@ -1214,4 +1216,25 @@ GO
 CREATE TABLE DiscountScheme (DiscountSchemeID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL)
 GO
 CREATE TABLE DiscountSchemeDetail (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, DiscountSchemeID int NULL, TypeOfScheme int NULL, SchemeItemID int NULL, Quantity decimal(18,4) NULL, Rate decimal(18,4) NULL)
+=======
+-- 013 M3 stock item (s6stock): the opening balance (quantity, rate, value) and the options saved with the item.
+ALTER TABLE tblStockItem ADD Openingbalance decimal(18,4) NULL
+GO
+ALTER TABLE tblStockItem ADD Openingrate decimal(18,4) NULL
+GO
+ALTER TABLE tblStockItem ADD Openingvalue decimal(18,4) NULL
+GO
+ALTER TABLE tblStockItem ADD Maintainbatches bit NULL
+GO
+ALTER TABLE tblStockItem ADD Expirydates bit NULL
+GO
+ALTER TABLE tblStockItem ADD Trackdateofmfg bit NULL
+GO
+ALTER TABLE tblStockItem ADD Maintaincomponents bit NULL
+GO
+ALTER TABLE tblStockItem ADD Isstandardrates bit NULL
+GO
+ALTER TABLE tblStockItem ADD Isdefaultledgers bit NULL
+GO
+ALTER TABLE tblStockItem ADD TrackSerialNumbers bit NULL
 GO
