@@ -161,12 +161,12 @@ Public Class StockItemDialogsTests
     <Fact>
     Public Sub OpeningBalanceIsSavedWithTheItem()
         WithNewItem(Sub(item)
-                        CType(Field(item, "txtName"), Control).Text = "Copper Wire"
+                        CType(Field(item, "txtName"), Control).Text = "Brass Wire"
                         CType(Field(item, "txtQuantity"), Control).Text = "12"
                         CType(Field(item, "txtOpRate"), Control).Text = "2.5"
                         CType(Field(item, "txtRateValue"), Control).Text = "30"
                         item.GetType().GetMethod("ProcessCmdKey", Flags).Invoke(item, New Object() {New Message, Keys.Control Or Keys.A})
-                        Dim row As DataRow = db.Query("HomeCo", "SELECT Openingbalance, Openingrate, Openingvalue FROM tblStockItem WHERE Name = 'Copper Wire'").Rows(0)
+                        Dim row As DataRow = db.Query("HomeCo", "SELECT Openingbalance, Openingrate, Openingvalue FROM tblStockItem WHERE Name = 'Brass Wire'").Rows(0)
                         Assert.Equal(New Decimal() {12D, 2.5D, 30D}, row.ItemArray.Select(Function(v) CDec(v)).ToArray())
                     End Sub)
     End Sub
