@@ -1184,11 +1184,7 @@ CREATE TABLE ItemAttribute (
 )
 GO
 
--- =====================================================================
-GO
-
-GO
-
+-- ===================================================================================
 -- 013 small masters (set M12/M13): brands' and manufacturers' descriptions (013 Brand,
 -- Manufacturer: frmBrand, frmManufacturer save name, description and alias); tenders (013
 -- Tender, frmTender: name, ledger, currency, kind, order, in use, validation mask).
@@ -1200,7 +1196,8 @@ GO
 ALTER TABLE tblManufacturer ADD AliasName nvarchar(255) NULL
 GO
 CREATE TABLE tblTender (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, LedgerID int NULL, CurrencyID int NULL, AdditionalDetailType int NULL, DisplayOrder int NULL, IsInActive bit NULL, ValidationMask nvarchar(255) NULL, RemoteID nvarchar(50) NULL)
-=======
+GO
+
 -- s6acct (013 M6-M10): a voucher type's prefixes, suffixes and restart numbering (013 clsMasters.SaveVoucherType;
 -- columns as VoucherPrefixView, VoucherSuffixView and VoucherRestartNumberingView name them).
 CREATE TABLE VoucherPrefix (PrefixID int IDENTITY(1,1) NOT NULL PRIMARY KEY, VTypeID int NULL, RestartFrom datetime NULL, Particulars nvarchar(255) NULL)
@@ -1216,7 +1213,8 @@ GO
 CREATE TABLE DiscountScheme (DiscountSchemeID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL)
 GO
 CREATE TABLE DiscountSchemeDetail (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, DiscountSchemeID int NULL, TypeOfScheme int NULL, SchemeItemID int NULL, Quantity decimal(18,4) NULL, Rate decimal(18,4) NULL)
-=======
+GO
+
 -- 013 M3 stock item (s6stock): the opening balance (quantity, rate, value) and the options saved with the item.
 ALTER TABLE tblStockItem ADD Openingbalance decimal(18,4) NULL
 GO
