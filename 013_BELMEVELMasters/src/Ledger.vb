@@ -1,4 +1,4 @@
-Imports System.Xml
+﻿Imports System.Xml
 
 <Serializable()> _
 Partial Public Class Ledger
@@ -21,7 +21,7 @@ Partial Public Class Ledger
 
 #Region "Constructor"
     Public Sub New(ByVal _view As LedgerView, ByVal row As DataRow)
-        MyBase.New(_view)
+        MyBase.New(_view, row)
 
     End Sub
 

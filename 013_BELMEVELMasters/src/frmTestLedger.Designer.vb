@@ -1,4 +1,4 @@
-Partial Class frmTestLedger
+﻿Partial Class frmTestLedger
     Inherits BELMEVEL.MasterBaseNew
 
 #Region "  Windows Form Designer generated code  "
@@ -302,6 +302,9 @@ Partial Class frmTestLedger
         Me.txtCreditLimit = New Landevel.UI.XpTextBox()
         Me.lblCreditLimit = New System.Windows.Forms.Label()
         Me.chkMaintainCommission = New Landevel.UI.XpCheckBox()
+        Me.chkCommissionOnRealisation = New Landevel.UI.XpCheckBox()
+        Me.grdCBalance = New GridExtensions.DataEntryGrid()
+        Me.grdAlias = New AliasGridView()
         CType(Me.PopupMenu1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.pnlDutyHead.SuspendLayout()
@@ -397,8 +400,8 @@ Partial Class frmTestLedger
         'pnlDutyHead
         '
         resources.ApplyResources(Me.pnlDutyHead, "pnlDutyHead")
-        Me.pnlDutyHead.Controls.Add(Me.cboDutyHead)
         Me.pnlDutyHead.Controls.Add(Me.lblDutyHead)
+        Me.pnlDutyHead.Controls.Add(Me.cboDutyHead)
         Me.pnlDutyHead.Name = "pnlDutyHead"
         '
         'lblDutyHead
@@ -478,8 +481,8 @@ Partial Class frmTestLedger
         '
         'XpGroupBox21
         '
-        Me.XpGroupBox21.Controls.Add(Me.cboStatementAddress)
         Me.XpGroupBox21.Controls.Add(Me.lblStatementAddress)
+        Me.XpGroupBox21.Controls.Add(Me.cboStatementAddress)
         resources.ApplyResources(Me.XpGroupBox21, "XpGroupBox21")
         Me.XpGroupBox21.Name = "XpGroupBox21"
         '
@@ -527,9 +530,10 @@ Partial Class frmTestLedger
         '
         'Frame_OpBal
         '
-        Me.Frame_OpBal.Controls.Add(Me.cmbDrCr)
-        Me.Frame_OpBal.Controls.Add(Me.txtOpBal)
         Me.Frame_OpBal.Controls.Add(Me.lblOpBal)
+        Me.Frame_OpBal.Controls.Add(Me.txtOpBal)
+        Me.Frame_OpBal.Controls.Add(Me.cmbDrCr)
+        Me.Frame_OpBal.Controls.Add(Me.lblCrDr)
         resources.ApplyResources(Me.Frame_OpBal, "Frame_OpBal")
         Me.Frame_OpBal.Name = "Frame_OpBal"
         '
@@ -563,8 +567,8 @@ Partial Class frmTestLedger
         '
         'Frame_CalcMethod
         '
-        Me.Frame_CalcMethod.Controls.Add(Me.cmbCalcMethod)
         Me.Frame_CalcMethod.Controls.Add(Me.lblCalcMethod)
+        Me.Frame_CalcMethod.Controls.Add(Me.cmbCalcMethod)
         resources.ApplyResources(Me.Frame_CalcMethod, "Frame_CalcMethod")
         Me.Frame_CalcMethod.Name = "Frame_CalcMethod"
         '
@@ -585,8 +589,8 @@ Partial Class frmTestLedger
         '
         'Frame_PriceLevel
         '
-        Me.Frame_PriceLevel.Controls.Add(Me.cmbPriceLevel)
         Me.Frame_PriceLevel.Controls.Add(Me.lblPricingLevel)
+        Me.Frame_PriceLevel.Controls.Add(Me.cmbPriceLevel)
         resources.ApplyResources(Me.Frame_PriceLevel, "Frame_PriceLevel")
         Me.Frame_PriceLevel.Name = "Frame_PriceLevel"
         '
@@ -605,8 +609,8 @@ Partial Class frmTestLedger
         '
         'Frame_Currency
         '
-        Me.Frame_Currency.Controls.Add(Me.cmbCurrency)
         Me.Frame_Currency.Controls.Add(Me.lblCurrency)
+        Me.Frame_Currency.Controls.Add(Me.cmbCurrency)
         resources.ApplyResources(Me.Frame_Currency, "Frame_Currency")
         Me.Frame_Currency.Name = "Frame_Currency"
         '
@@ -636,8 +640,10 @@ Partial Class frmTestLedger
         '
         'Frame_OpBalance
         '
-        Me.Frame_OpBalance.Controls.Add(Me.cmbGroups)
         Me.Frame_OpBalance.Controls.Add(Me.Panel5)
+        Me.Frame_OpBalance.Controls.Add(Me.lblUnder)
+        Me.Frame_OpBalance.Controls.Add(Me.cmbGroups)
+        Me.Frame_OpBalance.Controls.Add(Me.lblParentGroup)
         resources.ApplyResources(Me.Frame_OpBalance, "Frame_OpBalance")
         Me.Frame_OpBalance.Name = "Frame_OpBalance"
         '
@@ -652,8 +658,8 @@ Partial Class frmTestLedger
         'Panel5
         '
         resources.ApplyResources(Me.Panel5, "Panel5")
-        Me.Panel5.Controls.Add(Me.txtName)
         Me.Panel5.Controls.Add(Me.lblName)
+        Me.Panel5.Controls.Add(Me.txtName)
         Me.Panel5.Name = "Panel5"
         '
         'lblName
@@ -741,8 +747,13 @@ Partial Class frmTestLedger
         '
         resources.ApplyResources(Me.Frame_MailingDetails, "Frame_MailingDetails")
         Me.Frame_MailingDetails.Controls.Add(Me.lblMailNotes)
+        Me.Frame_MailingDetails.Controls.Add(Me.txtMailNotes)
+        Me.Frame_MailingDetails.Controls.Add(Me.lblAcNo)
+        Me.Frame_MailingDetails.Controls.Add(Me.txtAcNo)
         Me.Frame_MailingDetails.Controls.Add(Me.lblSalesTaxNo)
+        Me.Frame_MailingDetails.Controls.Add(Me.txtSalesTaxNo)
         Me.Frame_MailingDetails.Controls.Add(Me.lblIncomeTaxNo)
+        Me.Frame_MailingDetails.Controls.Add(Me.txtIncomeTaxNo)
         Me.Frame_MailingDetails.Name = "Frame_MailingDetails"
         '
         'lblMailNotes
@@ -847,14 +858,36 @@ Partial Class frmTestLedger
         'pnlBody
         '
         Me.pnlBody.Controls.Add(Me.Frame_OpBalance)
+        Me.pnlBody.Controls.Add(Me.Frame_AliasGrid)
+        Me.pnlBody.Controls.Add(Me.Frame_OpBal)
+        Me.pnlBody.Controls.Add(Me.chkMaintainBal)
+        Me.pnlBody.Controls.Add(Me.Frame_CreditPeriod)
+        Me.pnlBody.Controls.Add(Me.pnlCommission)
+        Me.pnlBody.Controls.Add(Me.chkCostCentres)
+        Me.pnlBody.Controls.Add(Me.chkInventoryVal)
+        Me.pnlBody.Controls.Add(Me.chkActiveIntCalc)
+        Me.pnlBody.Controls.Add(Me.Frame_CalcMethod)
+        Me.pnlBody.Controls.Add(Me.Frame_Percentage)
+        Me.pnlBody.Controls.Add(Me.Frame_EffectiveDate)
+        Me.pnlBody.Controls.Add(Me.Frame_Currency)
+        Me.pnlBody.Controls.Add(Me.Frame_PriceLevel)
+        Me.pnlBody.Controls.Add(Me.Frame_MailingDetails)
+        Me.pnlBody.Controls.Add(Me.TableLayoutPanel1)
+        Me.pnlBody.Controls.Add(Me.pnlAttachment)
+        Me.pnlBody.Controls.Add(Me.PnlActivities)
         Me.pnlBody.Controls.Add(Me.Label6)
         Me.pnlBody.Controls.Add(Me.pnlVAT)
-        Me.pnlBody.Controls.Add(Me.pnlTypeOfDutyTax)
-        Me.pnlBody.Controls.Add(Me.Frame_CalcMethod)
+        Me.pnlBody.Controls.Add(Me.pnlDutyHead)
         Me.pnlBody.Controls.Add(Me.pnlDefaultVatTaxClass)
+        Me.pnlBody.Controls.Add(Me.chkServiceTax)
+        Me.pnlBody.Controls.Add(Me.chkExciseDetails)
+        Me.pnlBody.Controls.Add(Me.chkIsFBTApplicable)
+        Me.pnlBody.Controls.Add(Me.chkTcsApplicable)
         Me.pnlBody.Controls.Add(Me.pnlTCS)
-        Me.pnlBody.Controls.Add(Me.pnlChequePrinting)
         Me.pnlBody.Controls.Add(Me.pnlTDSApplicable)
+        Me.pnlBody.Controls.Add(Me.pnlDepreciation)
+        Me.pnlBody.Controls.Add(Me.pnlChequePrinting)
+        Me.pnlBody.Controls.Add(Me.Frame_ClosingBalance)
         resources.ApplyResources(Me.pnlBody, "pnlBody")
         Me.pnlBody.Name = "pnlBody"
         '
@@ -870,6 +903,7 @@ Partial Class frmTestLedger
         'pnlVAT
         '
         Me.pnlVAT.Controls.Add(Me.Label7)
+        Me.pnlVAT.Controls.Add(Me.pnlTypeOfDutyTax)
         resources.ApplyResources(Me.pnlVAT, "pnlVAT")
         Me.pnlVAT.Name = "pnlVAT"
         '
@@ -910,7 +944,11 @@ Partial Class frmTestLedger
         'pnlDefaultVatTaxClass
         '
         resources.ApplyResources(Me.pnlDefaultVatTaxClass, "pnlDefaultVatTaxClass")
+        Me.pnlDefaultVatTaxClass.Controls.Add(Me.Label2)
         Me.pnlDefaultVatTaxClass.Controls.Add(Me.cboDefaultVatTaxClass)
+        Me.pnlDefaultVatTaxClass.Controls.Add(Me.chkUsedInVatReturn)
+        Me.pnlDefaultVatTaxClass.Controls.Add(Me.lblVatTinNo)
+        Me.pnlDefaultVatTaxClass.Controls.Add(Me.txtVatTinNo)
         Me.pnlDefaultVatTaxClass.Name = "pnlDefaultVatTaxClass"
         '
         'txtVatTinNo
@@ -940,8 +978,8 @@ Partial Class frmTestLedger
         '
         'pnlTCS
         '
-        Me.pnlTCS.Controls.Add(Me.cboNatureOfGoods)
         Me.pnlTCS.Controls.Add(Me.Label9)
+        Me.pnlTCS.Controls.Add(Me.cboNatureOfGoods)
         resources.ApplyResources(Me.pnlTCS, "pnlTCS")
         Me.pnlTCS.Name = "pnlTCS"
         '
@@ -1010,14 +1048,14 @@ Partial Class frmTestLedger
         'pnlChequePrinting
         '
         resources.ApplyResources(Me.pnlChequePrinting, "pnlChequePrinting")
-        Me.pnlChequePrinting.Controls.Add(Me.txtSignatory2)
-        Me.pnlChequePrinting.Controls.Add(Me.Label17)
-        Me.pnlChequePrinting.Controls.Add(Me.txtSignatory1)
-        Me.pnlChequePrinting.Controls.Add(Me.Label19)
-        Me.pnlChequePrinting.Controls.Add(Me.ButtonPreviewCheque)
-        Me.pnlChequePrinting.Controls.Add(Me.txtChequeFilename)
         Me.pnlChequePrinting.Controls.Add(Me.Label16)
+        Me.pnlChequePrinting.Controls.Add(Me.txtChequeFilename)
         Me.pnlChequePrinting.Controls.Add(Me.ButtonChequeFilename)
+        Me.pnlChequePrinting.Controls.Add(Me.ButtonPreviewCheque)
+        Me.pnlChequePrinting.Controls.Add(Me.Label19)
+        Me.pnlChequePrinting.Controls.Add(Me.txtSignatory1)
+        Me.pnlChequePrinting.Controls.Add(Me.Label17)
+        Me.pnlChequePrinting.Controls.Add(Me.txtSignatory2)
         Me.pnlChequePrinting.Name = "pnlChequePrinting"
         '
         'txtSignatory2
@@ -1120,12 +1158,18 @@ Partial Class frmTestLedger
         '
         resources.ApplyResources(Me.pnlCommission, "pnlCommission")
         Me.pnlCommission.Controls.Add(Me.pnlCreditLimit)
+        Me.pnlCommission.Controls.Add(Me.chkMaintainCommission)
+        Me.pnlCommission.Controls.Add(Me.tbTCS)
+        Me.pnlCommission.Controls.Add(Me.lblCommissionCalculationMethod)
+        Me.pnlCommission.Controls.Add(Me.cboCommissionCalculationMethod)
+        Me.pnlCommission.Controls.Add(Me.chkOverrideCommission)
+        Me.pnlCommission.Controls.Add(Me.chkCommissionOnRealisation)
         Me.pnlCommission.Name = "pnlCommission"
         '
         'pnlCreditLimit
         '
-        Me.pnlCreditLimit.Controls.Add(Me.txtCreditLimit)
         Me.pnlCreditLimit.Controls.Add(Me.lblCreditLimit)
+        Me.pnlCreditLimit.Controls.Add(Me.txtCreditLimit)
         resources.ApplyResources(Me.pnlCreditLimit, "pnlCreditLimit")
         Me.pnlCreditLimit.Name = "pnlCreditLimit"
         '
@@ -1143,6 +1187,74 @@ Partial Class frmTestLedger
         '
         resources.ApplyResources(Me.chkMaintainCommission, "chkMaintainCommission")
         Me.chkMaintainCommission.Name = "chkMaintainCommission"
+        '
+        'The frames' other controls: each label before its editor, in the frames the names imply
+        '
+        Me.Frame_AliasGrid.Controls.Add(Me.grdAlias)
+        Me.grdAlias.Name = "grdAlias"
+        Me.grdAlias.Size = New System.Drawing.Size(300, 60)
+        Me.Frame_CreditPeriod.Controls.Add(Me.lblDefCreditPeriod)
+        Me.Frame_CreditPeriod.Controls.Add(Me.txtDefCreditPeriod)
+        Me.Frame_Percentage.Controls.Add(Me.lblPercentOfCalc)
+        Me.Frame_Percentage.Controls.Add(Me.txtPercentCalc)
+        Me.Frame_EffectiveDate.Controls.Add(Me.lblDtOfReconcile)
+        Me.Frame_EffectiveDate.Controls.Add(Me.DTP_ReconcileDt)
+        Me.XpGroupBox21.Controls.Add(Me.lblBillingAddress)
+        Me.XpGroupBox21.Controls.Add(Me.cboBillingAddress)
+        Me.XpGroupBox21.Controls.Add(Me.lblShippingAddress)
+        Me.XpGroupBox21.Controls.Add(Me.cboShippingAddress)
+        Me.TableLayoutPanel1.AutoSize = True
+        Me.pnlAttachment.Controls.Add(Me.lblPicture)
+        Me.pnlAttachment.Controls.Add(Me.cmdOpenAttachments)
+        Me.cmdOpenAttachments.Size = New System.Drawing.Size(160, 25)
+        Me.btnPicture.Dock = System.Windows.Forms.DockStyle.Right
+        Me.btnPicture.Width = 40
+        Me.PnlActivities.Controls.Add(Me.lblNatureOfActivities)
+        Me.PnlActivities.Controls.Add(Me.cboNatureOfActivities)
+        Me.pnlDepreciation.Controls.Add(Me.Label10)
+        Me.pnlDepreciation.Controls.Add(Me.txtDepreciation)
+        Me.pnlDepreciation.Controls.Add(Me.Label13)
+        Me.pnlDepreciation.Controls.Add(Me.txtDepreciationIT)
+        Me.pnlDepreciation.Controls.Add(Me.Label14)
+        Me.pnlDepreciation.Controls.Add(Me.txtDepOpBalCompany)
+        Me.pnlDepreciation.Controls.Add(Me.Label15)
+        Me.pnlDepreciation.Controls.Add(Me.txtDepOpBalIT)
+        Me.Frame_ClosingBalance.Controls.Add(Me.Label18)
+        Me.Frame_ClosingBalance.Controls.Add(Me.grdCBalance)
+        Me.Frame_ClosingBalance.Controls.Add(Me.Panel1)
+        Me.grdCBalance.Name = "grdCBalance"
+        Me.grdCBalance.Size = New System.Drawing.Size(400, 100)
+        Me.Panel1.Controls.Add(Me.lblDr)
+        Me.Panel1.Controls.Add(Me.lblTotDrVal)
+        Me.Panel1.Controls.Add(Me.lblCr)
+        Me.Panel1.Controls.Add(Me.lblTotCrVal)
+        Me.Panel1.Controls.Add(Me.lblDiff)
+        Me.Panel1.Controls.Add(Me.lblTotDiffVal)
+        Me.chkCommissionOnRealisation.Name = "chkCommissionOnRealisation"
+        resources.ApplyResources(Me.chkCommissionOnRealisation, "chkCommissionOnRealisation")
+        Me.tbTCS.ColumnCount = 2
+        Me.tbTCS.AutoSize = True
+        Me.pnlBody.FlowDirection = System.Windows.Forms.FlowDirection.TopDown
+        Me.pnlBody.WrapContents = False
+        Me.pnlVAT.AutoSize = True
+        Me.pnlTDSApplicable.AutoSize = True
+        Me.Label6.AutoSize = True
+        Me.Label7.AutoSize = True
+        Me.chkMaintainBal.AutoSize = True
+        Me.chkCostCentres.AutoSize = True
+        Me.chkInventoryVal.AutoSize = True
+        Me.chkActiveIntCalc.AutoSize = True
+        Me.chkServiceTax.AutoSize = True
+        Me.chkExciseDetails.AutoSize = True
+        Me.chkIsFBTApplicable.AutoSize = True
+        Me.chkTcsApplicable.AutoSize = True
+        Me.chkIsTDSApplicable.AutoSize = True
+        Me.chkIgnoreTDSExemptionLimit.AutoSize = True
+        Me.chkUsedInVatReturn.AutoSize = True
+        Me.chkMaintainCommission.AutoSize = True
+        Me.chkOverrideCommission.AutoSize = True
+        Me.chkCommissionOnRealisation.AutoSize = True
+        Me.lblCommissionRate.AutoSize = True
         '
         'frmTestLedger
         '
