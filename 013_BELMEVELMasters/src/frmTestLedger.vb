@@ -1,4 +1,4 @@
-Imports BELMEVEL.Repository
+﻿Imports BELMEVEL.Repository
 Partial Public Class frmTestLedger
     Implements IDataEntry
     Implements IWindowID
@@ -425,6 +425,12 @@ Partial Public Class frmTestLedger
 
         InitializeDataTables()
         GetAllMasters(eFeatures.efLedger)
+        ' The ledgers to alter are picked in the under-view list (the base screen's name strip).
+        FillUnderViewCombo("SELECT ID, Name FROM Ledger ORDER BY Name", "Name", "ID")
+        cmbUnderView.SelectedIndex = -1
+        MyBase.txtName.Visible = False
+        pnlMasterName.Visible = True
+        AttachFormEvents = True
 
         'If this is a AlterLedger feature call then set the master id to do the
         'The necessary operations for AlterLedger feature
@@ -435,6 +441,7 @@ Partial Public Class frmTestLedger
             RDo.MasterID = ClsCommon.AlterMasterId
             mKey = CInt(ClsCommon.AlterMasterId)
             CreateOrAlterMode = False
+            cmbUnderView.SelectedValue = mKey
         Else
             RDo.MasterID = CStr(Constants.PRIMARYCONNECTIONID)
             CreateOrAlterMode = True
@@ -923,8 +930,22 @@ Partial Public Class frmTestLedger
     End Sub
 
 
-    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    ''' <summary>
+    ''' A ledger picked in the under-view list is loaded for altering: it becomes the screen's
+    ''' ledger (with its row of the ledger rows) and its name is shown.
+    ''' </summary>
+    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbUnderView.SelectedIndexChanged
         MyBase.cmbUnderView_SelectedIndexChanged(eventSender, eventArgs)
+        If Not AttachFormEvents OrElse cmbUnderView.SelectedIndex < 0 OrElse Not IsNumeric(cmbUnderView.SelectedValue) OrElse CInt(cmbUnderView.SelectedValue) <= 0 Then Return
+        mKey = CInt(cmbUnderView.SelectedValue)
+        mName = cmbUnderView.Text
+        ledger = New LedgerView().Find(mKey)
+        If ledger Is Nothing Then Return
+        Dim rows As DataRow() = mLedgerDataTable.Select("ID = '" & mKey & "'")
+        SetObjectAndGetDRCR(ledger, mName, cmbUnderView.SelectedIndex, If(rows.Length = 0, 0, mLedgerDataTable.Rows.IndexOf(rows(0))))
+        txtName.Text = ledger.Name
+        ModeCA = eSaveModeType.Alter
+        IsAddMode = False
     End Sub
 
 #Region "Index Based Calculations"
@@ -1768,8 +1789,15 @@ Partial Public Class frmTestLedger
 
     End Sub
 
+    ''' <summary>
+    ''' Alt+C in an address list opens the ledger's address book, in the credit limit the credit
+    ''' limits; elsewhere it creates a new ledger (the base screen's keys).
+    ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyCode As System.Windows.Forms.Keys) As Boolean
-
+        If keyCode = (Keys.Alt Or Keys.C) Then
+            If cboBillingAddress.Focused OrElse cboShippingAddress.Focused OrElse cboStatementAddress.Focused Then ShowAddress() : Return True
+            If txtCreditLimit.Focused Then setCreditLimit(txtCreditLimit.Text) : Return True
+        End If
         Return MyBase.ProcessCmdKey(msg, keyCode)
     End Function
 

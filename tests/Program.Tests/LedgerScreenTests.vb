@@ -1,0 +1,96 @@
+Imports System.Reflection
+Imports BELMEVEL
+Imports BELMEVEL.UI
+
+''' <summary>The ledger screen's fields, its sub-dialogs and altering a ledger, on the company database HomeCo.</summary>
+<Collection("Company")>
+Public Class LedgerScreenTests
+    Private ReadOnly db As CompanyDatabaseFixture
+
+    Public Sub New(ByVal fixture As CompanyDatabaseFixture)
+        db = fixture
+    End Sub
+
+    ''' <summary>Opens the ledger screen from the masters gallery's factory, runs check on it and closes the main window.</summary>
+    Private Shared Sub OnLedgerScreen(ByVal check As Action(Of Form))
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            main.Show()
+            Application.DoEvents()
+            Call New BELMEVEL.Masters.MasterFactory().Show(WID.Masters.Accounts.Ledger)
+            Dim ledger As Form = main.MdiChildren.Single(Function(f) f.GetType().Name = "frmTestLedger")
+            Application.DoEvents()
+            check(ledger)
+        Finally
+            main.Hide()
+            main.Dispose()
+        End Try
+    End Sub
+
+    Private Shared Function Find(ByVal f As Form, ByVal name As String) As Control
+        Return f.Controls.Find(name, True).First(Function(c) c.Visible)
+    End Function
+
+    ''' <summary>Runs act and returns the type names of the modal windows it opened (each closed), one per line.</summary>
+    Private Shared Function ModalOpenedBy(ByVal act As Action) As String
+        Dim seen As New List(Of String)
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim box As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
+                               If box Is Nothing Then Return
+                               seen.Add(box.GetType().Name)
+                               box.Close()
+                           End Sub
+        t.Start()
+        act()
+        t.Dispose()
+        Return String.Join(vbLf, seen)
+    End Function
+
+    <Fact>
+    Public Sub LedgerScreenShowsItsFieldsLabelled()
+        OnLedgerScreen(Sub(ledger)
+                           Assert.Equal("Name", Find(ledger, "lblName").Text)
+                           Assert.Equal("Under", Find(ledger, "lblUnder").Text)
+                           Assert.Equal("Opening balance", Find(ledger, "lblOpBal").Text)
+                           Assert.Equal("Maintain balances bill-by-bill", Find(ledger, "chkMaintainBal").Text)
+                           Assert.Equal("Credit limit", Find(ledger, "lblCreditLimit").Text)
+                           Assert.Equal("Billing address", Find(ledger, "lblBillingAddress").Text)
+                       End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LedgerChosenOnTheScreenLoadsAndSavesItsNewName()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Mehta Agencies')")
+        Dim id As Integer = CInt(db.Query("HomeCo", "SELECT ID FROM LEDGER WHERE Name = 'Mehta Agencies'").Rows(0)(0))
+        OnLedgerScreen(Sub(ledger)
+                           Dim under As ComboBox = CType(Find(ledger, "cmbUnderView"), ComboBox)
+                           under.SelectedValue = id
+                           Dim name As Control = Find(ledger, "txtName")
+                           Assert.Equal("Mehta Agencies", name.Text)
+                           name.Text = "Mehta Agencies Pvt"
+                           ledger.GetType().GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ledger, New Object() {New Message, Keys.Control Or Keys.A})
+                       End Sub)
+        Dim rows As DataTable = db.Query("HomeCo", "SELECT ID FROM LEDGER WHERE Name = 'Mehta Agencies Pvt'")
+        Assert.Equal(1, rows.Rows.Count)
+        Assert.Equal(id, CInt(rows.Rows(0)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub AttachmentButtonsOpenTheirDialogs()
+        OnLedgerScreen(Sub(ledger)
+                           Assert.Contains("frmShowLedgerAttachments", ModalOpenedBy(Sub() CType(Find(ledger, "cmdOpenAttachments"), Button).PerformClick()))
+                           Assert.Contains("frmAttachments", ModalOpenedBy(Sub() CType(Find(ledger, "btnPicture"), Button).PerformClick()))
+                       End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AltCInTheCreditLimitOpensTheCreditLimits()
+        OnLedgerScreen(Sub(ledger)
+                           ledger.Activate()
+                           Find(ledger, "txtCreditLimit").Select()
+                           Application.DoEvents()
+                           Assert.Equal("frmCreditLimit", ModalOpenedBy(Sub() ledger.GetType().GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ledger, New Object() {New Message, Keys.Alt Or Keys.C})))
+                       End Sub)
+    End Sub
+End Class
