@@ -1,4 +1,4 @@
-Option Explicit On 
+﻿Option Explicit On 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmAttachments
     Inherits BaseDialog2
@@ -14,6 +14,13 @@ Partial Class frmAttachments
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.grd = New GridExtensions.DataEntryGrid()
+        Me.grd.Name = "grd"
+        Me.grd.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Controls.Add(Me.grd)
+        Me.ClientSize = New System.Drawing.Size(420, 260)
+        Me.Name = "frmAttachments"
+        Me.Text = "Attachments"
     End Sub
 
 End Class
