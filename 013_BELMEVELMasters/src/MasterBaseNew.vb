@@ -1,4 +1,4 @@
-Namespace Global.BELMEVEL
+﻿Namespace Global.BELMEVEL
 ''' <summary>
 ''' The XP colour scheme attribute applies to this base and so to every derived master screen.
 ''' </summary>
@@ -495,6 +495,7 @@ Public Class MasterBaseNew
             rowHeight = Math.Max(rowHeight, c.Height)
         Next
         If parent.Dock = DockStyle.None Then parent.AutoSize = True
+        If parent.Dock = DockStyle.None AndAlso TypeOf parent Is Panel Then DirectCast(parent, Panel).AutoSizeMode = AutoSizeMode.GrowAndShrink
         If TypeOf parent Is ScrollableControl Then DirectCast(parent, ScrollableControl).AutoScroll = True
     End Sub
 
