@@ -425,6 +425,7 @@ Partial Public Class frmTestLedger
 
         InitializeDataTables()
         GetAllMasters(eFeatures.efLedger)
+        FillGroupsCombo()
         ' The ledgers to alter are picked in the under-view list (the base screen's name strip).
         FillUnderViewCombo("SELECT ID, Name FROM Ledger ORDER BY Name", "Name", "ID")
         cmbUnderView.SelectedIndex = -1
@@ -835,6 +836,7 @@ Partial Public Class frmTestLedger
             End If
         End If
         ledger.Name = txtName.Text
+        If cmbGroups.SelectedValue IsNot Nothing Then ledger.ParentID = CInt(cmbGroups.SelectedValue)
         ledger.Save()
         LastSavedRecordID = ledger.ID
         Return True
@@ -944,6 +946,7 @@ Partial Public Class frmTestLedger
         Dim rows As DataRow() = mLedgerDataTable.Select("ID = '" & mKey & "'")
         SetObjectAndGetDRCR(ledger, mName, cmbUnderView.SelectedIndex, If(rows.Length = 0, 0, mLedgerDataTable.Rows.IndexOf(rows(0))))
         txtName.Text = ledger.Name
+        cmbGroups.SelectedValue = ledger.ParentID
         ModeCA = eSaveModeType.Alter
         IsAddMode = False
     End Sub
@@ -1347,8 +1350,12 @@ Partial Public Class frmTestLedger
 
     End Sub
 
+    ''' <summary>The groups a ledger can be under (the group rows) in the Under list.</summary>
     Private Sub FillGroupsCombo()
-
+        cmbGroups.DataSource = mGroupDataTable
+        cmbGroups.DisplayMember = "Name"
+        cmbGroups.ValueMember = "ID"
+        cmbGroups.SelectedIndex = -1
     End Sub
 #End Region
 

@@ -77,6 +77,20 @@ Public Class LedgerScreenTests
     End Sub
 
     <Fact>
+    Public Sub NewLedgerIsSavedUnderTheGroupChosen()
+        db.Execute("HomeCo", "INSERT INTO [Group] (Name, ParentID, PrimaryGroup) VALUES ('Sundry Debtors', 0, 1)")
+        Dim gid As Integer = CInt(db.Query("HomeCo", "SELECT GroupID FROM [Group] WHERE Name = 'Sundry Debtors'").Rows(0)(0))
+        OnLedgerScreen(Sub(ledger)
+                           Dim press As MethodInfo = ledger.GetType().GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance)
+                           press.Invoke(ledger, New Object() {New Message, Keys.Alt Or Keys.C})
+                           Find(ledger, "txtName").Text = "Joshi Traders"
+                           CType(Find(ledger, "cmbGroups"), ComboBox).SelectedValue = gid
+                           press.Invoke(ledger, New Object() {New Message, Keys.Control Or Keys.A})
+                       End Sub)
+        Assert.Equal(gid, CInt(db.Query("HomeCo", "SELECT ParentID FROM LEDGER WHERE Name = 'Joshi Traders'").Rows(0)(0)))
+    End Sub
+
+    <Fact>
     Public Sub AttachmentButtonsOpenTheirDialogs()
         OnLedgerScreen(Sub(ledger)
                            Assert.Contains("frmShowLedgerAttachments", ModalOpenedBy(Sub() CType(Find(ledger, "cmdOpenAttachments"), Button).PerformClick()))
