@@ -1,4 +1,4 @@
-Imports BELMEVEL.Interface
+﻿Imports BELMEVEL.Interface
 
 <Serializable()> _
 Public Class LedgerAddressDetailView
@@ -12,19 +12,19 @@ Public Class LedgerAddressDetailView
     ''' one.
     ''' </summary>
     Public Sub New(ByVal owner As Ledger, ByVal bLoadAllData As Boolean)
-        MyBase.New(owner, Nothing, Nothing)
+        MyBase.New(owner, "LedgerAddressDetail", "LedgerAddressDetailID")
     End Sub
 
 
     Public Sub New(ByVal owner As Ledger)
-        MyBase.New(owner, Nothing, Nothing)
+        MyBase.New(owner, "LedgerAddressDetail", "LedgerAddressDetailID")
     End Sub
 
     ''' <summary>
     ''' This view is created with no owning ledger.
     ''' </summary>
     Public Sub New()
-        MyBase.New(Nothing, Nothing, Nothing)
+        MyBase.New(Nothing, "LedgerAddressDetail", "LedgerAddressDetailID")
     End Sub
 
 
@@ -49,6 +49,7 @@ Public Class LedgerAddressDetailView
     Public Function CreateAddressDetails() As ILedgerAddressDetail
     End Function
     Protected Overrides Function GetViewQuery() As String
+        Return MyBase.GetViewQuery()
     End Function
 
 #End Region

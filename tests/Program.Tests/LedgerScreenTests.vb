@@ -107,4 +107,5 @@ Public Class LedgerScreenTests
                            Assert.Equal("frmCreditLimit", ModalOpenedBy(Sub() ledger.GetType().GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ledger, New Object() {New Message, Keys.Alt Or Keys.C})))
                        End Sub)
     End Sub
+
 End Class
