@@ -332,7 +332,7 @@ Public Class GridDataProvider
     "Edit_Version, " &
     "UDFField01 as [" & GetStructure("Cost Center Category").Columns(14).Caption & "], " &
     "LayoutForBase as Layout, " &
-    " Default, " &
+    " [Default], " &
     "[Report Title], " &
     "[Language Name], " &
     "[Style Sheet Name], " &
@@ -393,7 +393,7 @@ Public Class GridDataProvider
     "Edit_Version, " &
     "UDFField01 as [" & GetStructure("Currency").Columns(15).Caption & "], " &
     "Layout, " &
-    " Default, " &
+    " [Default], " &
     "[Report Title], " &
     "[Narration 1], " &
     "[Narration 2], " &

@@ -54,6 +54,9 @@ namespace SqlServer
         public List<Tok> TranslateTokens(List<Tok> input)
         {
             var t = new List<Tok>(input);
+            // a keyword after a dot is a column name (t.Group)
+            for (int i = 1; i < t.Count; i++)
+                if (t[i].Kind == TokKind.Word && t[i - 1].IsOp(".") && Keywords.Contains(t[i].Text)) t[i] = new Tok(TokKind.Quoted, t[i].Text) { Pos = t[i].Pos, End = t[i].End };
             AliasAssignments(t);
             var o = new List<Tok>();
             if (t.Count > 1 && t[0].Is("DELETE"))
