@@ -40,6 +40,8 @@ namespace SqlServer
                     if (!string.IsNullOrEmpty(table) && !string.IsNullOrEmpty(column))
                     {
                         full[i] = declaredType(info["BaseCatalogName"] as string, table, column);
+                        // a computed column (declared "computed:type") is read-only
+                        if (full[i] != null && full[i].StartsWith("computed:")) { cols[i].Computed = true; full[i] = full[i].Substring(9); }
                         if (!string.IsNullOrEmpty(full[i])) decl[i] = full[i].Split('(')[0].Trim();
                         cols[i].Identity = info["IsAutoIncrement"] is bool && (bool)info["IsAutoIncrement"];
                         cols[i].NotNull = info["AllowDBNull"] is bool && !(bool)info["AllowDBNull"];

@@ -62,11 +62,11 @@ namespace SqlServer
             if (c.Count == 1) return o;
             int i = 1;
             Tok type = c[i++];
+            if (type.Is("AS")) { o.AddRange(c.Skip(1)); return o; }   // a computed column: name AS (expression)
             var typeToks = new List<Tok> { type };
             if (i < c.Count && c[i].IsOp("(")) { int e = Close(c, i); if (!c[i + 1].Is("MAX")) typeToks.AddRange(c.GetRange(i, e - i + 1)); i = e + 1; }
             if (identity) { o.Add(Raw("INTEGER PRIMARY KEY AUTOINCREMENT")); }
             else if (type.Is("timestamp") || type.Is("rowversion")) o.Add(Raw("BLOB"));
-            else if (type.Is("AS")) { o.Add(type); o.AddRange(c.Skip(i)); return o; }
             else
             {
                 o.AddRange(typeToks);

@@ -937,8 +937,8 @@ namespace SqlServer
             if (declared.TryGetValue(key, out type)) return type;
             using (var c = conn.CreateCommand())
             {
-                c.CommandText = "SELECT name, type FROM pragma_table_info(@t, @s)"; c.Parameters.AddWithValue("@t", table); c.Parameters.AddWithValue("@s", catalog ?? "main");
-                using (var r = c.ExecuteReader()) while (r.Read()) declared[(catalog ?? "main") + "." + table + "." + r.GetString(0)] = r.GetString(1).ToLowerInvariant().Replace(" ", "");
+                c.CommandText = "SELECT name, type, hidden FROM pragma_table_xinfo(@t, @s)"; c.Parameters.AddWithValue("@t", table); c.Parameters.AddWithValue("@s", catalog ?? "main");
+                using (var r = c.ExecuteReader()) while (r.Read()) declared[(catalog ?? "main") + "." + table + "." + r.GetString(0)] = (r.GetInt32(2) >= 2 ? "computed:" : "") + r.GetString(1).ToLowerInvariant().Replace(" ", "");
             }
             return declared.TryGetValue(key, out type) ? type : null;
         }

@@ -16,7 +16,7 @@ namespace SqlServer
         public ColKind Kind;
         public int Size;      // bytes for Int/Float/DateTime, chars for NVarChar (-1 = max), bytes for VarBinary (-1 = max)
         public byte Precision = 38, Scale;
-        public bool Identity, NotNull, Fixed;   // Fixed: char(n)/nchar(n), padded to Size
+        public bool Identity, NotNull, Fixed, Computed;   // Fixed: char(n)/nchar(n), padded to Size; Computed: read-only
     }
 
     public class TdsWriter
@@ -79,7 +79,7 @@ namespace SqlServer
             Byte(0x81); UShort(cols.Count);
             foreach (var c in cols)
             {
-                Int(0); UShort(c.Identity ? 0x0011 : (c.NotNull && (c.Kind == ColKind.NVarChar || c.Kind == ColKind.VarBinary) ? 0 : 0x0001) | 0x0008);
+                Int(0); UShort(c.Identity ? 0x0011 : (c.NotNull && (c.Kind == ColKind.NVarChar || c.Kind == ColKind.VarBinary) ? 0 : 0x0001) | (c.Computed ? 0x0020 : 0x0008));
                 TypeInfo(c);
                 BVarChar(c.Name);
             }
