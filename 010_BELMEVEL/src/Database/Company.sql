@@ -1245,7 +1245,8 @@ GO
 -- transaction lists name, over the tables where their rows live (tblCurrency, CostCategory,
 -- CostCentreClass, CostCentre, CostCentreAllocation, [Group], LEDGER, Project, Vouchers,
 -- VoucherTypes, AccountingAllocations). A voucher's VchType is its voucher type's ID; a list
--- column the program keeps nowhere else is NULL or a new NULL column.
+-- column the program keeps nowhere else is NULL or a new NULL column; every project is of
+-- Type 1 (a computed column, so the project screen's saves leave it out).
 -- ===================================================================================
 CREATE VIEW Currency AS SELECT Currency_Name AS Symbol, CAST(1 AS decimal(18,6)) AS Conversion, 2 AS Decimals, sCurrencyCode AS Suffix, CAST(NULL AS nvarchar(50)) AS Entity, CAST(NULL AS nvarchar(50)) AS [Data Entity], CAST(NULL AS nvarchar(50)) AS [Alert], CAST(NULL AS nvarchar(50)) AS Import_Export, CAST(NULL AS int) AS [User ID], CAST(NULL AS nvarchar(50)) AS Users, Currency_ID AS UID, Currency_ID AS CUID, 0 AS Edit_Version, CAST(NULL AS nvarchar(255)) AS Layout, CAST(0 AS bit) AS [Default], CAST(NULL AS nvarchar(255)) AS UDFField01, CAST(NULL AS nvarchar(255)) AS [Report Title], Currency_NameVariation AS [Narration 1], sCurrencyName AS [Narration 2], CAST(NULL AS nvarchar(50)) AS [Language Name], CAST(NULL AS nvarchar(255)) AS [Style Sheet Name], CAST(NULL AS nvarchar(255)) AS [NarrStyle Sheet Name] FROM tblCurrency
 GO
