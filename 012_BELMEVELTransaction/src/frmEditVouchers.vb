@@ -25,6 +25,8 @@ Public Class frmEditVouchers
         InitializeComponent()
         'Add any initialization after the InitializeComponent() call.
         grd.XtraSetControlReadonly()
+        dt = GetDataTable()
+        grd.DataSource = dt
         ' Customize reads grd.MainView and its columns, so it has to run after InitializeComponent
         ' has built the grid.
         Customize()
@@ -106,8 +108,9 @@ Public Class frmEditVouchers
 
 
     End Function
+    ''' <summary>The company's vouchers, as the list shows them.</summary>
     Private Function GetDataTable() As DataTable
-
+        Return New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT * FROM Vouchers")
     End Function
 
     ''' <summary>
