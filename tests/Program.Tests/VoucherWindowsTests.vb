@@ -35,4 +35,19 @@ Public Class VoucherWindowsTests
                         End Using
                     End Sub)
     End Sub
+
+    <Fact>
+    Public Sub TheStockJournalShowsItsHeaderAboveItsSourceAndDestinationGridsSideBySide()
+        WithCompany(Sub()
+                        Using f As New frmStockJournal("", 0)
+                            f.Show()
+                            Dim header As Control = f.Controls.Find("pnlTop", False).Single()
+                            Dim source As Control = f.Controls.Find("grd1", True).Single(), destination As Control = f.Controls.Find("grd2", True).Single()
+                            Assert.True(header.Controls.Contains(f.Controls.Find("txtVoucherNo", True).Single().Parent))
+                            Assert.True(source.Width > 0 AndAlso destination.Width > 0)
+                            Assert.True(f.RectangleToClient(source.RectangleToScreen(source.ClientRectangle)).Top >= header.Bottom)
+                            Assert.True(source.Right <= destination.Left)
+                        End Using
+                    End Sub)
+    End Sub
 End Class
