@@ -27,6 +27,12 @@ Partial Class frmPOS
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.txtInvoiceNo = New Landevel.UI.XpTextBox() With {.Name = "txtInvoiceNo", .Location = New System.Drawing.Point(49, 2), .Size = New System.Drawing.Size(60, 21)}
+        Me.dtp_VoucherDate = New BELMEVEL.UI.Controls.TallyDate() With {.Name = "dtp_VoucherDate", .Location = New System.Drawing.Point(145, 2), .Size = New System.Drawing.Size(100, 21)}
+        Me.cbo_Godown = New BELMEVEL.UI.Controls.AutoCompleteCombo() With {.Name = "cbo_Godown", .Location = New System.Drawing.Point(50, 0), .Size = New System.Drawing.Size(140, 21)}
+        Me.cbo_Ledger = New BELMEVEL.UI.Controls.AutoCompleteCombo() With {.Name = "cbo_Ledger", .Location = New System.Drawing.Point(245, 0), .Size = New System.Drawing.Size(145, 21)}
+        Me.cbo_VoucherClass = New BELMEVEL.UI.Controls.AutoCompleteCombo() With {.Name = "cbo_VoucherClass", .Location = New System.Drawing.Point(430, 0), .Size = New System.Drawing.Size(200, 21), .Visible = False}
+        Me.cbo_VatTaxClass = New BELMEVEL.UI.Controls.AutoCompleteCombo() With {.Name = "cbo_VatTaxClass", .Location = New System.Drawing.Point(670, 0), .Size = New System.Drawing.Size(150, 21)}
         Me.lblVchName = New System.Windows.Forms.Label()
         Me.lbl_VoucherClass = New System.Windows.Forms.Label()
         Me.lbl_Godown = New System.Windows.Forms.Label()
@@ -166,6 +172,7 @@ Partial Class frmPOS
         Me.Panel2.Controls.Add(Me.lbl_Godown)
         Me.Panel2.Controls.Add(Me.lbl_VatTaxClass)
         Me.Panel2.Controls.Add(Me.lbl_SalesLedger)
+        Me.Panel2.Controls.AddRange(New System.Windows.Forms.Control() {Me.cbo_Godown, Me.cbo_Ledger, Me.cbo_VoucherClass, Me.cbo_VatTaxClass})
         Me.Panel2.Location = New System.Drawing.Point(0, 28)
         Me.Panel2.Margin = New System.Windows.Forms.Padding(0)
         Me.Panel2.Name = "Panel2"
@@ -177,6 +184,7 @@ Partial Class frmPOS
         Me.pnlTop.Controls.Add(Me.Label1)
         Me.pnlTop.Controls.Add(Me.ComboBox1)
         Me.pnlTop.Controls.Add(Me.lbl_Date)
+        Me.pnlTop.Controls.AddRange(New System.Windows.Forms.Control() {Me.txtInvoiceNo, Me.dtp_VoucherDate})
         Me.pnlTop.Dock = System.Windows.Forms.DockStyle.Fill
         Me.pnlTop.Location = New System.Drawing.Point(0, 0)
         Me.pnlTop.Margin = New System.Windows.Forms.Padding(0)

@@ -50,4 +50,16 @@ Public Class VoucherWindowsTests
                         End Using
                     End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ThePOSWindowLoadsWithItsInvoiceNumberDateGodownLedgerAndTaxBoxes()
+        WithCompany(Sub()
+                        Using f As New frmPOS("", 0)
+                            f.Show()
+                            Assert.Equal(New String() {"txtInvoiceNo", "dtp_VoucherDate"}, f.Controls.Find("pnlTop", True).Single().Controls.Cast(Of Control)().Select(Function(c) c.Name).Where(Function(n) n.StartsWith("txt") OrElse n.StartsWith("dtp")).ToArray())
+                            Assert.False(f.cbo_Ledger.Enabled)
+                            Assert.True(f.cbo_Godown.Visible AndAlso f.cbo_VatTaxClass.Visible)
+                        End Using
+                    End Sub)
+    End Sub
 End Class
