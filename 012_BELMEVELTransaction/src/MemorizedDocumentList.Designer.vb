@@ -74,7 +74,7 @@ Partial Class MemorizedDocumentList
         Me.DataGridView1.Location = New System.Drawing.Point(4, 70)
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.ReadOnly = True
-        Me.DataGridView1.RowHeadersWidth = 3
+        Me.DataGridView1.RowHeadersWidth = 4
         Me.DataGridView1.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
         Me.DataGridView1.RowTemplate.Height = 15
         Me.DataGridView1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect

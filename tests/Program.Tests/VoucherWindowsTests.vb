@@ -62,4 +62,16 @@ Public Class VoucherWindowsTests
                         End Using
                     End Sub)
     End Sub
+
+    <Fact>
+    Public Sub TheMemorizedDocumentListShowsEachMemorizedDocumentWithItsAmount()
+        db.Execute("HomeCo", "INSERT INTO MemorizedDocuments (DocumentName, RemindMe, HowOften, StartDate, VoucherID, TotalAmount) VALUES ('Office rent', 1, 'Every 2 Days', '2026-12-01', 3, 1250.5)")
+        WithCompany(Sub()
+                        Using f As New MemorizedDocumentList()
+                            f.Show()
+                            Dim row As DataGridViewRow = CType(f.Controls.Find("DataGridView1", True).Single(), DataGridView).Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(0).Value).StartsWith("Office rent"))
+                            Assert.Equal("1,250.50", row.Cells(1).Value)
+                        End Using
+                    End Sub)
+    End Sub
 End Class

@@ -87,18 +87,9 @@ Public Class Style
 
     <DebuggerHidden()> _
         Private Shared Function GetLocaleDateFormat() As String
-        Dim sFormat As String
-        Dim i As Integer
-        Dim nSuccess As Integer
-
-        sFormat = Space(256)
-        ' A 256-character buffer. The API returns 0 on failure, in which case the fixed fallback
-        ' pattern is used.
-        nSuccess = ntGetLocaleInfo(LOCALE_USER_DEFAULT, &H20, sFormat, 256)
-        If nSuccess = 0 Then Return "gg.mm.dd"
-        ' The returned text ends in Chr(0); only what precedes it is kept.
-        i = At(Chr(0), sFormat)
-        Return Left(sFormat, i - 1)
+        ' The user's locale long date pattern (LOCALE_SLONGDATE, &H20), read through the framework: the
+        ' Windows API (kernel32 GetLocaleInfo) is not there under Mono.
+        Return Globalization.CultureInfo.CurrentCulture.DateTimeFormat.LongDatePattern
     End Function
 
     ''' <summary>

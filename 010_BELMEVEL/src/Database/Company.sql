@@ -1238,3 +1238,6 @@ ALTER TABLE tblStockItem ADD Isdefaultledgers bit NULL
 GO
 ALTER TABLE tblStockItem ADD TrackSerialNumbers bit NULL
 GO
+-- s6vsweep (012 V13): memorized documents and their reminders (012 MemorizeDAL, ReminderDate, MemorizedDocumentList).
+CREATE TABLE MemorizedDocuments (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, DocumentName nvarchar(255) NULL, RemindMe bit NULL, HowOften nvarchar(50) NULL, StartDate datetime NULL, VoucherID int NULL, TotalAmount decimal(18,4) NULL)
+GO
