@@ -92,7 +92,7 @@ Namespace Global.BELMEVEL.Common
         End Function
 
         Public Function GetLookupCurrency() As DataTable
-            Return New DBMisc().GetDataTableSQL("SELECT * FROM Currency")
+            Return New DBMisc().GetDataTableSQL("SELECT Currency_ID, Currency_Name AS CCYISOCode FROM tblCurrency")
         End Function
 
         ''' <summary>The VouchersID of the voucher of that type and number (0 when there is none).</summary>

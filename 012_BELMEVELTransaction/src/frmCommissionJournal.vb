@@ -47,6 +47,11 @@ Public Class frmCommissionJournal
         End Get
     End Property
 
+    ''' <summary>A new, empty voucher of the named voucher type (here always a commission journal).</summary>
+    Private Function GetObject(ByVal sVoucherType As String) As CommissionJournal
+        Return New CommissionJournal
+    End Function
+
     ''' <summary>Guess: the ledgers commission is booked to (expense ledgers), as the expense combo lists them.</summary>
     Private ReadOnly Property ExpenseLedgers() As DataTable
         Get

@@ -171,6 +171,22 @@ Public Class frmVoucherBase
         Controls.Add(pnlPort)
         Controls.Add(pnlButtons)
         KeyPreview = True
+        baseControls = Controls.Cast(Of Control)().ToArray()
+    End Sub
+
+    ''' <summary>The form's own controls once the base has built them; the screen's designer adds the others.</summary>
+    Private ReadOnly baseControls As Control()
+
+    ''' <summary>
+    ''' The controls the screen's designer put on the form go into the grid panel, which docks
+    ''' beside the side bar, so the base's panels do not hide them.
+    ''' </summary>
+    Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+        For Each c As Control In Controls.Cast(Of Control)().Except(baseControls).ToList()
+            pnl_grdContainer.Controls.Add(c)
+        Next
+        pnl_grdContainer.BringToFront()
+        MyBase.OnLoad(e)
     End Sub
 
     Private Function NewButton(ByVal name As String, ByVal text As String) As Button

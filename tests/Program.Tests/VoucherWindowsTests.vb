@@ -41,12 +41,12 @@ Public Class VoucherWindowsTests
         WithCompany(Sub()
                         Using f As New frmStockJournal("", 0)
                             f.Show()
-                            Dim header As Control = f.Controls.Find("pnlTop", False).Single()
+                            Dim header As Control = f.Controls.Find("pnlTop", True).Single()
                             Dim source As Control = f.Controls.Find("grd1", True).Single(), destination As Control = f.Controls.Find("grd2", True).Single()
                             Assert.True(header.Controls.Contains(f.Controls.Find("txtVoucherNo", True).Single().Parent))
                             Assert.True(source.Width > 0 AndAlso destination.Width > 0)
-                            Assert.True(f.RectangleToClient(source.RectangleToScreen(source.ClientRectangle)).Top >= header.Bottom)
-                            Assert.True(source.Right <= destination.Left)
+                            Assert.True(source.RectangleToScreen(source.ClientRectangle).Top >= header.RectangleToScreen(header.ClientRectangle).Bottom)
+                            Assert.True(source.RectangleToScreen(source.ClientRectangle).Right <= destination.RectangleToScreen(destination.ClientRectangle).Left)
                         End Using
                     End Sub)
     End Sub
@@ -71,6 +71,19 @@ Public Class VoucherWindowsTests
                             f.Show()
                             Dim row As DataGridViewRow = CType(f.Controls.Find("DataGridView1", True).Single(), DataGridView).Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(0).Value).StartsWith("Office rent"))
                             Assert.Equal("1,250.50", row.Cells(1).Value)
+                        End Using
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheCommissionJournalLoadsAndShowsItsFieldsInTheGridPanelBesideTheSideBar()
+        WithCompany(Sub()
+                        Using f As New frmCommissionJournal("")
+                            f.Show()
+                            Dim panel As Control = f.Controls.Find("pnl_grdContainer", False).Single()
+                            Assert.Equal(0, f.Controls.IndexOf(panel))
+                            Assert.Same(panel, f.Controls.Find("grd", True).Single().Parent)
+                            Assert.Same(panel, f.Controls.Find("cboCurrency", True).Single().Parent)
                         End Using
                     End Sub)
     End Sub

@@ -1238,6 +1238,12 @@ ALTER TABLE tblStockItem ADD Isdefaultledgers bit NULL
 GO
 ALTER TABLE tblStockItem ADD TrackSerialNumbers bit NULL
 GO
--- s6vsweep (012 V13): memorized documents and their reminders (012 MemorizeDAL, ReminderDate, MemorizedDocumentList).
+-- s6vsweep (012 vouchers sweep): memorized documents and their reminders (012 MemorizeDAL, ReminderDate,
+-- MemorizedDocumentList); a sales voucher's due date and the agent earning commission on it (012
+-- DBTransactions.GetCommissionSalesVouchers, commission journal).
 CREATE TABLE MemorizedDocuments (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, DocumentName nvarchar(255) NULL, RemindMe bit NULL, HowOften nvarchar(50) NULL, StartDate datetime NULL, VoucherID int NULL, TotalAmount decimal(18,4) NULL)
+GO
+ALTER TABLE Vouchers ADD DueDate datetime NULL
+GO
+ALTER TABLE Vouchers ADD AgentID int NULL
 GO
