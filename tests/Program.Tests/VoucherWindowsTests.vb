@@ -87,4 +87,15 @@ Public Class VoucherWindowsTests
                         End Using
                     End Sub)
     End Sub
+
+    <Fact>
+    Public Sub TheAdditionalCostOfPurchaseOpensWithItsAccountsAboveItsGridAndNarrationBelow()
+        WithCompany(Sub()
+                        Using f As New frmAdditionalCostOfPurchase("")
+                            f.Show()
+                            Dim account As Control = f.Controls.Find("cboPaymentAccount", True).Single(), grid As Control = f.Controls.Find("grd", True).Single()
+                            Assert.True(account.Bottom <= grid.Top AndAlso grid.Bottom <= f.Controls.Find("meNarration", True).Single().Top)
+                        End Using
+                    End Sub)
+    End Sub
 End Class
