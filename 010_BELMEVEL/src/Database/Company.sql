@@ -1282,3 +1282,13 @@ CREATE VIEW [Item Tax Table] AS SELECT AccountingAllocationsID AS TID, CAST(NULL
 GO
 CREATE VIEW Voucher_Bank_Table AS SELECT VouchersID AS TID, CAST(NULL AS nvarchar(255)) AS [Bank Name], CAST(NULL AS nvarchar(50)) AS [Branch Code], CAST(NULL AS nvarchar(50)) AS [Exchange Code], ChequeNumber AS [Cheque No], CAST(NULL AS datetime) AS [Instrument Date], CAST(NULL AS nvarchar(50)) AS [Currency], CAST(NULL AS nvarchar(50)) AS TT, CAST(NULL AS decimal(18,4)) AS Charges, CAST(NULL AS decimal(18,6)) AS [Exchange Rate] FROM Vouchers
 GO
+
+-- s6vsweep (012 vouchers sweep): memorized documents and their reminders (012 MemorizeDAL, ReminderDate,
+-- MemorizedDocumentList); a sales voucher's due date and the agent earning commission on it (012
+-- DBTransactions.GetCommissionSalesVouchers, commission journal).
+CREATE TABLE MemorizedDocuments (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, DocumentName nvarchar(255) NULL, RemindMe bit NULL, HowOften nvarchar(50) NULL, StartDate datetime NULL, VoucherID int NULL, TotalAmount decimal(18,4) NULL)
+GO
+ALTER TABLE Vouchers ADD DueDate datetime NULL
+GO
+ALTER TABLE Vouchers ADD AgentID int NULL
+GO
