@@ -19,6 +19,9 @@ Partial Class frmLOA
     Friend WithEvents grd As GridExtensions.MyGridControl
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         components = New System.ComponentModel.Container()
+        Me.grd = New GridExtensions.MyGridControl
+        Me.grd.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Controls.Add(Me.grd)
         Me.Text = "Customize Report"
         Me.ClientSize = New System.Drawing.Size(392, 358)
         Me.MinimumSize = New System.Drawing.Size(424, 470)

@@ -67,6 +67,7 @@ Imports Syncfusion.Windows.Forms.Grid
     End Sub
 
     Public Sub SetParam(Optional ByVal fileName As String = "") Implements BELMEVEL.IReportForm.SetParam
+        If DisplayOptions Is Nothing Then SetParam1(New ParamLOA With {.ReportName = "List of Accounts"})
         DisplayOptions.SetValue_Filename(fileName)
     End Sub
 
@@ -87,6 +88,11 @@ Imports Syncfusion.Windows.Forms.Grid
     End Sub
 
     Public Sub UpdateReport() Implements BELMEVEL.IReportForm.UpdateReport
+        grd.ColCount = 1
+        grd.RowCount = 1
+        grd.Alpha(0, 1) = "Particulars"
+        grd.ColWidth(1) = 300
+        dispLOA(GroupsLedgerXML().Tables(0).Select(), 1, True)
     End Sub
 
 #End Region
@@ -110,6 +116,7 @@ Imports Syncfusion.Windows.Forms.Grid
 #Region " Group-Ledger Levels "
 
     Private Function GroupsLedgerXML() As DataSet
+        Return GetDataSet("SELECT Name FROM LEDGER ORDER BY Name")
     End Function
 
     Private iFirstCol As Integer
@@ -122,7 +129,11 @@ Imports Syncfusion.Windows.Forms.Grid
     ''' same holds for the other disp routines.
     ''' </summary>
     Private Sub dispLOA(ByVal drs() As DataRow, ByRef rowindex As Integer, Optional ByVal bIsLedger As Boolean = False)
-
+        For Each dr As DataRow In drs
+            grd.RowCount = rowindex + 1
+            grd.Alpha(rowindex, 1) = CStr(dr("Name"))
+            rowindex += 1
+        Next
     End Sub
 
 #End Region
@@ -171,6 +182,8 @@ Imports Syncfusion.Windows.Forms.Grid
 #Region " Data "
 
     Private Function GetDataSet(ByVal query As String) As DataSet
+        GetDataSet = New DataSet
+        GetDataSet.Tables.Add(New DBMisc().GetDataTableSQL(query))
     End Function
 
     Private Sub dispData(ByVal drs() As DataRow, ByRef rowindex As Integer)
