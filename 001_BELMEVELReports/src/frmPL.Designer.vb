@@ -24,5 +24,16 @@ Partial Class frmPL
     'It can be modified using the Windows Form Designer.
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.pnlGridContainer = New System.Windows.Forms.Panel
+        Me.grd = New GridExtensions.MyGridControl
+        Me.grdGT = New GridExtensions.MyGridControl
+        Me.pnlGridContainer.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.grd.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.grdGT.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.grdGT.Height = 24
+        Me.pnlGridContainer.Controls.Add(Me.grd)
+        Me.pnlGridContainer.Controls.Add(Me.grdGT)
+        Me.Controls.Add(Me.pnlGridContainer)
+        Me.Text = "Profit & Loss A/c"
     End Sub
 End Class

@@ -22,6 +22,12 @@ Partial Class frmRatioAnalysis
     'It can be modified using the Windows Form Designer. 
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
-
+        Me.pnlGridContainer = New System.Windows.Forms.Panel
+        Me.grd = New GridExtensions.MyGridControl
+        Me.pnlGridContainer.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.grd.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.pnlGridContainer.Controls.Add(Me.grd)
+        Me.Controls.Add(Me.pnlGridContainer)
+        Me.Text = "Ratio Analysis"
     End Sub
 End Class
