@@ -189,6 +189,7 @@ Imports Syncfusion.Windows.Forms.Grid
     End Sub
 
     Public Overloads Sub SetParam(Optional ByVal fileName As String = "") Implements BELMEVEL.IReportForm.SetParam
+        If DisplayOptions Is Nothing Then SetParam(New ParamCategoryAnalysis)
         DisplayOptions.SetValue_Filename(fileName)
     End Sub
 

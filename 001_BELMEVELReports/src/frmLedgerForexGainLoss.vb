@@ -78,6 +78,7 @@ Imports Syncfusion.Windows.Forms.Grid
     End Function
 
     Public Overloads Sub SetParam(Optional ByVal fileName As String = "") Implements BELMEVEL.IReportForm.SetParam
+        If DisplayOptions Is Nothing Then SetParam(New ParamLedgerForexGainLoss)
         DisplayOptions.SetValue_Filename(fileName)
     End Sub
 
