@@ -164,9 +164,9 @@ Public Module ReportGlobals
         Return gMainConn
     End Function
 
-    ''' <summary>The text with every tag replaced by value (the temporary-table prefix in a query).</summary>
+    ''' <summary>The text with every tag replaced by value (the temporary-table prefix in a query: %tName or %tName% becomes valueName).</summary>
     Public Function ReplaceTag(ByVal text As String, ByVal tag As String, ByVal value As String) As String
-        Return text.Replace(tag, value)
+        Return System.Text.RegularExpressions.Regex.Replace(text, System.Text.RegularExpressions.Regex.Escape(tag) & "(\w+)%?", value & "$1")
     End Function
 
     ''' <summary>The prefix of the report tables made for this session (Voucher, Cancelledvch, VchType).

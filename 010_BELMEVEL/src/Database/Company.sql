@@ -1238,3 +1238,11 @@ ALTER TABLE tblStockItem ADD Isdefaultledgers bit NULL
 GO
 ALTER TABLE tblStockItem ADD TrackSerialNumbers bit NULL
 GO
+-- s6rep (001 reports): the session's report tables the voucher register (frmVoucherRegister) counts and names
+-- with the %t prefix (ReplaceTag/GetTempPrefix "tmp"): live vouchers, cancelled vouchers, voucher types.
+CREATE VIEW tmpVoucher AS SELECT * FROM Vouchers WHERE IsCancelled = 0
+GO
+CREATE VIEW tmpCancelledvch AS SELECT * FROM Vouchers WHERE IsCancelled = 1
+GO
+CREATE VIEW tmpVchType AS SELECT VoucherTypesID AS Type_ID, Name FROM VoucherTypes
+GO
