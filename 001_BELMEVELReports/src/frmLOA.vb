@@ -131,7 +131,7 @@ Imports Syncfusion.Windows.Forms.Grid
     Private Sub dispLOA(ByVal drs() As DataRow, ByRef rowindex As Integer, Optional ByVal bIsLedger As Boolean = False)
         For Each dr As DataRow In drs
             grd.RowCount = rowindex + 1
-            grd.Alpha(rowindex, 1) = CStr(dr("Name"))
+            grd.Alpha(rowindex, 1) = dr("Name").ToString()
             rowindex += 1
         Next
     End Sub
