@@ -14,13 +14,7 @@ Public Class AccountsMastersTests
         db = fixture
     End Sub
 
-    Private Shared Function Field(ByVal f As Form, ByVal name As String) As Control
-        Return CType(f.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly).GetValue(f), Control)
-    End Function
 
-    Private Shared Sub Press(ByVal f As Form, ByVal keys As Keys)
-        f.GetType().GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {New Message, keys})
-    End Sub
 
     ''' <summary>Opens the master of the window ID in the main window and hands its screen to use.</summary>
     Private Shared Sub WithMaster(ByVal sWID As String, ByVal use As Action(Of Form))

@@ -39,12 +39,6 @@ Public Class CompanyScreensTests
         db = fixture
     End Sub
 
-    Private Shared Function Field(ByVal o As Object, ByVal name As String) As Object
-        Dim flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public
-        Dim p As PropertyInfo = o.GetType().GetProperty(name, flags)
-        If p IsNot Nothing Then Return p.GetValue(o)
-        Return o.GetType().GetField(name, flags).GetValue(o)
-    End Function
 
     ''' <summary>Runs action, answering the first modal dialog that opens with answer.</summary>
     Private Shared Function WithDialog(ByVal answer As Action(Of Form), ByVal action As Action) As String

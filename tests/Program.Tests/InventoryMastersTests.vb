@@ -30,9 +30,6 @@ Public Class InventoryMastersTests
         Return main.ActiveMdiChild
     End Function
 
-    Private Shared Function Field(ByVal screen As Form, ByVal name As String) As Object
-        Return screen.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly).GetValue(screen)
-    End Function
 
     ''' <summary>True when the top-most control at the middle of ctl (searched down from the screen) is ctl or one of its parts.</summary>
     Private Shared Function ShowsOnTop(ByVal screen As Form, ByVal ctl As Control) As Boolean
@@ -46,9 +43,6 @@ Public Class InventoryMastersTests
         Return found Is ctl OrElse ctl.Contains(found)
     End Function
 
-    Private Shared Sub Press(ByVal screen As Form, ByVal keys As Keys)
-        screen.GetType().GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(screen, New Object() {New Message, keys})
-    End Sub
 
     <Fact>
     Public Sub MRPListShowsEveryItemWithItsMRP()

@@ -18,9 +18,6 @@ Public Class LCMasterTests
         Return main.MdiChildren.Single(Function(f) f.GetType().Name = "frmLCMaster")
     End Function
 
-    Private Shared Function Field(ByVal frm As Form, ByVal name As String) As Control
-        Return CType(frm.GetType().GetProperty(name, BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.DeclaredOnly).GetValue(frm), Control)
-    End Function
 
     <Fact>
     Public Sub LCMasterSavesANewLCRowAndDeleteRemovesIt()

@@ -11,9 +11,6 @@ Public Class LedgerTests
         db = fixture
     End Sub
 
-    Private Shared Sub Press(ByVal f As Form, ByVal keys As Keys)
-        f.GetType().GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {New Message, keys})
-    End Sub
 
     <Fact>
     Public Sub LedgerScreenCreatesALedgerRowAndDeleteRemovesIt()

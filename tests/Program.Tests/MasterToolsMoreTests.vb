@@ -11,17 +11,6 @@ Public Class MasterToolsMoreTests
         db = fixture
     End Sub
 
-    Private Shared Function Field(ByVal f As Form, ByVal name As String) As Object
-        Dim t As Type = f.GetType()
-        Do
-            Dim p As PropertyInfo = t.GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly)
-            If p IsNot Nothing Then Return p.GetValue(f)
-            Dim fi As FieldInfo = t.GetField(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly)
-            If fi IsNot Nothing Then Return fi.GetValue(f)
-            t = t.BaseType
-        Loop While t IsNot Nothing
-        Return Nothing
-    End Function
 
     ''' <summary>Opens the master screen of sWID in the main window, runs drive on it and closes the main window.</summary>
     Private Shared Sub OnScreen(ByVal sWID As String, ByVal drive As Action(Of Form))
@@ -38,9 +27,6 @@ Public Class MasterToolsMoreTests
         End Try
     End Sub
 
-    Private Shared Sub Press(ByVal f As Form, ByVal keys As Keys)
-        f.GetType().GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {New Message, keys})
-    End Sub
 
     <Fact>
     Public Sub MachineScreenLoadsAndLabelsItsFields()

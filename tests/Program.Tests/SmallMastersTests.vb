@@ -15,9 +15,6 @@ Public Class SmallMastersTests
         db = fixture
     End Sub
 
-    Private Shared Sub Press(ByVal f As Form, ByVal keys As Keys)
-        f.GetType().GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {New Message, keys})
-    End Sub
 
     Private Shared Function Box(ByVal f As Form, ByVal name As String) As Control
         Return f.Controls.Find(name, True).Single()

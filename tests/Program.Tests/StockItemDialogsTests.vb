@@ -28,11 +28,6 @@ Public Class StockItemDialogsTests
         End Try
     End Sub
 
-    Private Shared Function Field(ByVal owner As Object, ByVal name As String) As Object
-        Dim p As PropertyInfo = owner.GetType().GetProperty(name, Flags Or BindingFlags.DeclaredOnly)
-        If p IsNot Nothing Then Return p.GetValue(owner)
-        Return owner.GetType().GetField(name, Flags).GetValue(owner)
-    End Function
 
     ''' <summary>Calls the screen's handler while a timer hands each dialog that opens to onDialog and closes it; returns the dialogs' types.</summary>
     Private Shared Function DialogsOpenedBy(ByVal owner As Form, ByVal handler As String, ByVal args() As Object, Optional ByVal onDialog As Action(Of Form) = Nothing) As List(Of String)

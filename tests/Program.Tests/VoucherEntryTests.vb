@@ -25,9 +25,6 @@ Public Class VoucherEntryTests
         Return voucher
     End Function
 
-    Private Shared Sub Press(ByVal f As Form, ByVal keys As Keys)
-        f.GetType().GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {New Message, keys})
-    End Sub
 
     ''' <summary>Types text into the entry grid's cell as a user does (edit, type, Enter).</summary>
     Private Shared Sub Enter(ByVal voucher As Form, ByVal row As Integer, ByVal col As Integer, ByVal text As String)
