@@ -1,4 +1,4 @@
-Imports BELMEVEL.Masters.Constants
+﻿Imports BELMEVEL.Masters.Constants
 Imports System.ComponentModel
 Imports BELMEVEL.Masters.Interfaces
 ''' <summary>
@@ -162,16 +162,18 @@ End Sub
         Return False
     End Function
 
+    ''' <summary>Deletes the record's row from the company (its view's table).</summary>
     Public Overridable Sub Delete() Implements IBaseMasterEntity.Delete
-
+        ExecuteIDCommand(CommandOperation.DeleteByKey)
     End Sub
 
     Public Overridable Function IsValid() As Boolean Implements IBaseMasterEntity.IsValid
         Return False
     End Function
 
+    ''' <summary>Writes the record's row to the company (its view's table): added when new, else updated.</summary>
     Public Overridable Sub Save() Implements IBaseMasterEntity.Save
-
+        m_view.UpdateBaseView(Me)
     End Sub
 
     ''' <summary>

@@ -10,6 +10,16 @@ Partial Public Class frmDeducteeType
 
     Private dtCollecteeType As DataTable
 
+    ''' <summary>The table of the records (its rates in DeducteeTypeRate).</summary>
+    Private Const Table As String = "DeducteeType"
+
+    ''' <summary>The record's text fields (box txtX: column X of the table).</summary>
+    Private ReadOnly Property Fields As Control()
+        Get
+            Return New Control() {txtName, txtResidentialStatus, txtDeducteeStatus}
+        End Get
+    End Property
+
     Public Sub New()
         MyBase.New()
         InitializeComponent()
@@ -41,9 +51,15 @@ Partial Public Class frmDeducteeType
     End Sub
 
     Public Sub CreateNew() Implements IDataEntry.CreateNew
+        StatutoryMasterRows.Clear(Fields, grd)
+        ID = 0
+        cmbUnderView.SelectedIndex = -1
     End Sub
 
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
+        If Val(ID) = 0 Then Return
+        StatutoryMasterRows.Delete(Table, CInt(ID))
+        FillUnderViewCombo()
     End Sub
 
     Public Sub PrintDirect() Implements IDataEntry.PrintDirect
@@ -53,7 +69,14 @@ Partial Public Class frmDeducteeType
     End Sub
 
     Public Function Save() As Boolean Implements IDataEntry.Save
-        Return False
+        If Trim(txtName.Text) = "" Then
+            ShowRequiredFieldErrorBalloon(txtName)
+            Return False
+        End If
+        ClearError(txtName)
+        ID = StatutoryMasterRows.Save(Table, CInt(Val(ID)), Fields, grd, GetType(ECOL))
+        FillUnderViewCombo()
+        Return True
     End Function
 
     Public Function SaveAs() As Boolean Implements IDataEntry.SaveAs
@@ -68,19 +91,36 @@ Partial Public Class frmDeducteeType
 
 #End Region
 
-    Private Sub frmDeducteeType_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmDeducteeType_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        InitializeGrid()
+        FillUnderViewCombo()
+        CreateNew()
     End Sub
 
-    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbUnderView.SelectedIndexChanged
+        If mLoadingData OrElse cmbUnderView.SelectedIndex < 0 OrElse Not IsNumeric(cmbUnderView.SelectedValue) Then Return
+        FillDeducteeTypeData(CStr(cmbUnderView.SelectedValue))
     End Sub
 
+    ''' <summary>The saved records, to pick one for altering (the one on screen selected).</summary>
     Private Sub FillUnderViewCombo()
+        mLoadingData = True
+        cmbUnderView.DisplayMember = "Name"
+        cmbUnderView.ValueMember = "ID"
+        cmbUnderView.DataSource = StatutoryMasterRows.List(Table)
+        If Val(ID) = 0 Then cmbUnderView.SelectedIndex = -1 Else cmbUnderView.SelectedValue = CInt(ID)
+        mLoadingData = False
     End Sub
 
     Private Sub InitializeGrid()
+        StatutoryMasterRows.InitializeGrid(grd, GetType(ECOL))
     End Sub
 
     Private Sub FillDeducteeTypeData(ByVal DeducteeTypeID As String)
+        StatutoryMasterRows.Show(Table, CInt(DeducteeTypeID), Fields, grd, GetType(ECOL))
+        ID = CInt(DeducteeTypeID)
+        ModeCA = eSaveModeType.Alter
+        IsAddMode = False
     End Sub
 
 End Class
@@ -89,6 +129,16 @@ Partial Public Class frmFBTAssessee
     Implements IDataEntry, Utility.IWindowID
 
     Private dtAssesseeType As DataTable
+
+    ''' <summary>The table of the records (its rates in FBTAssesseeTypeRate).</summary>
+    Private Const Table As String = "FBTAssesseeType"
+
+    ''' <summary>The record's text fields (box txtX: column X of the table).</summary>
+    Private ReadOnly Property Fields As Control()
+        Get
+            Return New Control() {txtName, txtResidentialStatus, txtCollecteeStatus}
+        End Get
+    End Property
 
     Public Sub New()
         MyBase.New()
@@ -117,9 +167,15 @@ Partial Public Class frmFBTAssessee
     End Sub
 
     Public Sub CreateNew() Implements IDataEntry.CreateNew
+        StatutoryMasterRows.Clear(Fields, grd)
+        ID = 0
+        cmbUnderView.SelectedIndex = -1
     End Sub
 
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
+        If Val(ID) = 0 Then Return
+        StatutoryMasterRows.Delete(Table, CInt(ID))
+        FillUnderViewCombo()
     End Sub
 
     Public Sub PrintDirect() Implements IDataEntry.PrintDirect
@@ -129,7 +185,14 @@ Partial Public Class frmFBTAssessee
     End Sub
 
     Public Function Save() As Boolean Implements IDataEntry.Save
-        Return False
+        If Trim(txtName.Text) = "" Then
+            ShowRequiredFieldErrorBalloon(txtName)
+            Return False
+        End If
+        ClearError(txtName)
+        ID = StatutoryMasterRows.Save(Table, CInt(Val(ID)), Fields, grd, GetType(ECOL))
+        FillUnderViewCombo()
+        Return True
     End Function
 
     Public Function SaveAs() As Boolean Implements IDataEntry.SaveAs
@@ -144,19 +207,36 @@ Partial Public Class frmFBTAssessee
 
 #End Region
 
-    Private Sub frmFBTAssessee_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmFBTAssessee_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        InitializeGrid()
+        FillUnderViewCombo()
+        CreateNew()
     End Sub
 
-    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbUnderView.SelectedIndexChanged
+        If mLoadingData OrElse cmbUnderView.SelectedIndex < 0 OrElse Not IsNumeric(cmbUnderView.SelectedValue) Then Return
+        FillAssesseeTypeData(CStr(cmbUnderView.SelectedValue))
     End Sub
 
+    ''' <summary>The saved records, to pick one for altering (the one on screen selected).</summary>
     Private Sub FillUnderViewCombo()
+        mLoadingData = True
+        cmbUnderView.DisplayMember = "Name"
+        cmbUnderView.ValueMember = "ID"
+        cmbUnderView.DataSource = StatutoryMasterRows.List(Table)
+        If Val(ID) = 0 Then cmbUnderView.SelectedIndex = -1 Else cmbUnderView.SelectedValue = CInt(ID)
+        mLoadingData = False
     End Sub
 
     Private Sub InitializeGrid()
+        StatutoryMasterRows.InitializeGrid(grd, GetType(ECOL))
     End Sub
 
     Private Sub FillAssesseeTypeData(ByVal AssesseeTypeID As String)
+        StatutoryMasterRows.Show(Table, CInt(AssesseeTypeID), Fields, grd, GetType(ECOL))
+        ID = CInt(AssesseeTypeID)
+        ModeCA = eSaveModeType.Alter
+        IsAddMode = False
     End Sub
 
 End Class
@@ -165,6 +245,16 @@ Partial Public Class frmFBTCategory
     Implements IDataEntry, Utility.IWindowID
 
     Private dtFBTCategory As DataTable
+
+    ''' <summary>The table of the records (its rates in FBTCategoryRate).</summary>
+    Private Const Table As String = "FBTCategory"
+
+    ''' <summary>The record's text fields (box txtX: column X of the table).</summary>
+    Private ReadOnly Property Fields As Control()
+        Get
+            Return New Control() {txtName, txtSection, txtPaymentCode}
+        End Get
+    End Property
 
     Public Sub New()
         MyBase.New()
@@ -192,9 +282,15 @@ Partial Public Class frmFBTCategory
     End Sub
 
     Public Sub CreateNew() Implements IDataEntry.CreateNew
+        StatutoryMasterRows.Clear(Fields, grd)
+        ID = 0
+        cmbUnderView.SelectedIndex = -1
     End Sub
 
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
+        If Val(ID) = 0 Then Return
+        StatutoryMasterRows.Delete(Table, CInt(ID))
+        FillUnderViewCombo()
     End Sub
 
     Public Sub PrintDirect() Implements IDataEntry.PrintDirect
@@ -204,7 +300,14 @@ Partial Public Class frmFBTCategory
     End Sub
 
     Public Function Save() As Boolean Implements IDataEntry.Save
-        Return False
+        If Trim(txtName.Text) = "" Then
+            ShowRequiredFieldErrorBalloon(txtName)
+            Return False
+        End If
+        ClearError(txtName)
+        ID = StatutoryMasterRows.Save(Table, CInt(Val(ID)), Fields, grd, GetType(ECOL))
+        FillUnderViewCombo()
+        Return True
     End Function
 
     Public Function SaveAs() As Boolean Implements IDataEntry.SaveAs
@@ -219,19 +322,36 @@ Partial Public Class frmFBTCategory
 
 #End Region
 
-    Private Sub frmFBTCategory_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmFBTCategory_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        InitializeGrid()
+        FillUnderViewCombo()
+        CreateNew()
     End Sub
 
-    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbUnderView.SelectedIndexChanged
+        If mLoadingData OrElse cmbUnderView.SelectedIndex < 0 OrElse Not IsNumeric(cmbUnderView.SelectedValue) Then Return
+        FillFBTCategoryData(CStr(cmbUnderView.SelectedValue))
     End Sub
 
+    ''' <summary>The saved records, to pick one for altering (the one on screen selected).</summary>
     Private Sub FillUnderViewCombo()
+        mLoadingData = True
+        cmbUnderView.DisplayMember = "Name"
+        cmbUnderView.ValueMember = "ID"
+        cmbUnderView.DataSource = StatutoryMasterRows.List(Table)
+        If Val(ID) = 0 Then cmbUnderView.SelectedIndex = -1 Else cmbUnderView.SelectedValue = CInt(ID)
+        mLoadingData = False
     End Sub
 
     Private Sub InitializeGrid()
+        StatutoryMasterRows.InitializeGrid(grd, GetType(ECOL))
     End Sub
 
     Private Sub FillFBTCategoryData(ByVal FBTCategoryID As String)
+        StatutoryMasterRows.Show(Table, CInt(FBTCategoryID), Fields, grd, GetType(ECOL))
+        ID = CInt(FBTCategoryID)
+        ModeCA = eSaveModeType.Alter
+        IsAddMode = False
     End Sub
 
 End Class

@@ -980,8 +980,9 @@ Partial Public Class Ledger
 
     End Sub
 
+    ''' <summary>A ledger needs a name.</summary>
     Public Overrides Function IsValid() As Boolean
-
+        Return Name.Trim() <> ""
     End Function
 
     Public Overrides Sub Delete()

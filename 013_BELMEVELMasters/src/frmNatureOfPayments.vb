@@ -7,6 +7,16 @@ Partial Public Class frmNatureOfPayments
     Implements IDataEntry, Interfaces.IWindowID
 
     Private dtNatureOfGoods As DataTable
+
+    ''' <summary>The table of the records (its rates in NatureOfPaymentsRate).</summary>
+    Private Const Table As String = "NatureOfPayments"
+
+    ''' <summary>The record's text fields (box txtX: column X of the table).</summary>
+    Private ReadOnly Property Fields As Control()
+        Get
+            Return New Control() {txtName, txtSection, txtPaymentCode}
+        End Get
+    End Property
     ''' <summary>
     ''' Grid column indexes start at 1, so column 0 is never reached through this enum. Renumbering
     ''' a member changes which column of grd it names.
@@ -38,9 +48,15 @@ Partial Public Class frmNatureOfPayments
     End Sub
 
     Public Sub CreateNew() Implements Interfaces.IDataEntry.CreateNew
+        StatutoryMasterRows.Clear(Fields, grd)
+        ID = 0
+        cmbUnderView.SelectedIndex = -1
     End Sub
 
     Public Sub DeleteEntry() Implements Interfaces.IDataEntry.DeleteEntry
+        If Val(ID) = 0 Then Return
+        StatutoryMasterRows.Delete(Table, CInt(ID))
+        FillUnderViewCombo()
     End Sub
 
     Public Sub PrintDirect() Implements Interfaces.IDataEntry.PrintDirect
@@ -50,6 +66,14 @@ Partial Public Class frmNatureOfPayments
     End Sub
 
     Public Function Save() As Boolean Implements Interfaces.IDataEntry.Save
+        If Trim(txtName.Text) = "" Then
+            ShowRequiredFieldErrorBalloon(txtName)
+            Return False
+        End If
+        ClearError(txtName)
+        ID = StatutoryMasterRows.Save(Table, CInt(Val(ID)), Fields, grd, GetType(ECOL))
+        FillUnderViewCombo()
+        Return True
     End Function
 
     Public Function SaveAs() As Boolean Implements Interfaces.IDataEntry.SaveAs
@@ -65,10 +89,10 @@ Partial Public Class frmNatureOfPayments
 
 #Region " Form Events "
 
-    ''' <summary>
-    ''' With no Handles clause, this runs only when attached with AddHandler.
-    ''' </summary>
-    Private Sub frmNatureOfPayments_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmNatureOfPayments_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        InitializeGrid()
+        FillUnderViewCombo()
+        CreateNew()
     End Sub
 #End Region
 
@@ -78,18 +102,32 @@ Partial Public Class frmNatureOfPayments
     ''' This overrides the MasterBaseNew handler, so the base version runs only if this body calls
     ''' MyBase.
     ''' </summary>
-    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbUnderView.SelectedIndexChanged
+        If mLoadingData OrElse cmbUnderView.SelectedIndex < 0 OrElse Not IsNumeric(cmbUnderView.SelectedValue) Then Return
+        FillNatureOfPaymentsData(CStr(cmbUnderView.SelectedValue))
     End Sub
 #End Region
 
 #Region " Helper Functions "
+    ''' <summary>The saved records, to pick one for altering (the one on screen selected).</summary>
     Private Sub FillUnderViewCombo()
+        mLoadingData = True
+        cmbUnderView.DisplayMember = "Name"
+        cmbUnderView.ValueMember = "ID"
+        cmbUnderView.DataSource = StatutoryMasterRows.List(Table)
+        If Val(ID) = 0 Then cmbUnderView.SelectedIndex = -1 Else cmbUnderView.SelectedValue = CInt(ID)
+        mLoadingData = False
     End Sub
 
     Private Sub InitializeGrid()
+        StatutoryMasterRows.InitializeGrid(grd, GetType(ECOL))
     End Sub
 
     Private Sub FillNatureOfPaymentsData(ByVal NatureOfPaymentsID As String)
+        StatutoryMasterRows.Show(Table, CInt(NatureOfPaymentsID), Fields, grd, GetType(ECOL))
+        ID = CInt(NatureOfPaymentsID)
+        ModeCA = eSaveModeType.Alter
+        IsAddMode = False
     End Sub
 
 #End Region

@@ -37,13 +37,15 @@ Partial Public Class frmProjects
 
     Public Sub CreateNew() Implements IDataEntry.CreateNew
         ' The current entry is saved first. If that save returns False because the data is
-        ' invalid, the current entry stays loaded and no new project is created.
-        If InternalSave() = True Then
+        ' invalid, the current entry stays loaded and no new project is created. A blank entry that
+        ' is not stored (a new screen, a deleted project) has nothing to save.
+        If (prj.PrimaryKey = 0 AndAlso txtName.Text.Trim() = "") OrElse InternalSave() = True Then
             Dim oldWID As String = prj.PrimeWindowID
             prj = DAL.primeData.CreateProject
 
-            ' The new project is saved at once, before any of its fields are filled in.
-            DAL.primeData.SaveProject(prj)
+            ' The new project is saved by the next save, once its fields are filled in.
+            txtName.Text = ""
+            txtDescription.Text = ""
 
             '.....setting value null ...............
             Me.dtStartDate.Value = Nothing
@@ -72,6 +74,8 @@ Partial Public Class frmProjects
             If Not prj.Delete() Then
                 MsgBox("The selected item cannot be deleted since it is referenced in various transactions.", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, ApplicationAssistance.ApplicationName)
             Else
+                txtName.Text = ""
+                txtDescription.Text = ""
                 CreateNew()
             End If
         End If
@@ -98,8 +102,10 @@ Partial Public Class frmProjects
                 ' IsValidData checks the project as it stands, before the control values below are
                 ' copied into it.
                 If prj.IsValidData = False Then
+                    ShowRequiredFieldErrorBalloon(txtName)
                     Return False
                 End If
+                ClearError(txtName)
                 prj.Name = txtName.Text
                 prj.Description = txtDescription.Text
                 prj.UnderId = cmbUnder.EditValue

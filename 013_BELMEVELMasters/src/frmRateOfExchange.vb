@@ -79,19 +79,52 @@ Partial Public Class frmRateOfExchange : Inherits MasterBaseNew : Implements IDa
   Public Sub CreateNew() Implements IDataEntry.CreateNew
     Me.IsCreated = False
     Me.cmbUnderView.Enabled = False
+    Me.DTP_DateOfExchange.Enabled = True
     Me.FillExchangeRatesNew(Me.DTP_DateOfExchange.Value)
   End Sub
 
+  ''' <summary>Removes the selling and buying rates of the date on screen, and the date from the dates of change.</summary>
   Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
-
+    Dim day As Date = Me.DTP_DateOfExchange.Value.Date
+    Dim db As New DBMisc
+    For Each table As String In New String() {"SellingExchangeRate", "BuyingExchangeRate"}
+      db.ExecSQLQuery("DELETE FROM " & table & " WHERE ExchangeDate = @p0", day)
+    Next
+    db.ExecSQLQuery("DELETE FROM tblEffectiveDateofChanges WHERE DateofChange = @p0", day)
+    Me.FillUnderViewCombo()
   End Sub
   Public Sub PrintDirect() Implements IDataEntry.PrintDirect
   End Sub
   Public Sub PrintPreview() Implements IDataEntry.PrintPreview
   End Sub
 
+  ''' <summary>
+  ''' Stores each currency's selling and buying rate for the date on screen (replacing the rates
+  ''' of that date; a blank or zero rate is none) and keeps the date among the dates of change.
+  ''' </summary>
   Public Function Save() As Boolean Implements IDataEntry.Save
+    If Not Me.DTP_DateOfExchange.IsValid Then Return False
+    Dim day As Date = Me.DTP_DateOfExchange.Value.Date
+    Dim db As New DBMisc
+    For r As Integer = iStartRow To Me.grd.RowsCount - 1
+      Dim currencyID As Integer = CInt(Val(Me.grd(r, ECOL.ID).Text))
+      If currencyID = 0 Then Continue For
+      SaveRate(db, "SellingExchangeRate", currencyID, day, Me.grd(r, ECOL.SellingRate).Text)
+      SaveRate(db, "BuyingExchangeRate", currencyID, day, Me.grd(r, ECOL.BuyingRate).Text)
+    Next
+    If db.ExecuteQueryReturnField("SELECT pkEffectiveDateID FROM tblEffectiveDateofChanges WHERE DateofChange = @p0", day) Is Nothing Then
+      db.ExecSQLQuery("INSERT INTO tblEffectiveDateofChanges (DateofChange) VALUES (@p0)", day)
+    End If
+    Me.FillUnderViewCombo()
+    Me.grd.ResetChanges()
+    Return True
   End Function
+
+  ''' <summary>The rate of a currency on a day in table (SellingExchangeRate or BuyingExchangeRate): rate replaces the day's rate.</summary>
+  Private Shared Sub SaveRate(ByVal db As DBMisc, ByVal table As String, ByVal currencyID As Integer, ByVal day As Date, ByVal rate As String)
+    db.ExecSQLQuery("DELETE FROM " & table & " WHERE CurrencyID = @p0 AND ExchangeDate = @p1", currencyID, day)
+    If Val(rate) <> 0 Then db.ExecSQLQuery("INSERT INTO " & table & " (CurrencyID, ExchangeDate, MultiplyRate) VALUES (@p0, @p1, @p2)", currencyID, day, CDec(Val(rate)))
+  End Sub
   Public Function SaveAs() As Boolean Implements IDataEntry.SaveAs
 
   End Function
@@ -116,6 +149,8 @@ Partial Public Class frmRateOfExchange : Inherits MasterBaseNew : Implements IDa
     Me.ShowSearchPanel = False
     Me.FillUnderViewCombo()
     Me.InitializeGrid()
+    Me.DTP_DateOfExchange.Value = Date.Today
+    Me.CreateNew()
   End Sub
 
   Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)

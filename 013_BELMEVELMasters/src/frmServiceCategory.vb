@@ -6,6 +6,16 @@ Partial Public Class frmServiceCategory
     Inherits MasterBaseNew
     Implements IDataEntry, Interfaces.IWindowID
     Private dtServiceCategory As DataTable
+
+    ''' <summary>The table of the records (its rates in ServiceTaxCategoryRate).</summary>
+    Private Const Table As String = "ServiceTaxCategory"
+
+    ''' <summary>The record's text fields (box txtX: column X of the table).</summary>
+    Private ReadOnly Property Fields As Control()
+        Get
+            Return New Control() {txtName, txtCode, txtCategoryCode, txtAccountingCode}
+        End Get
+    End Property
     ''' <summary>
     ''' Grid column indexes run from 1 to 6, so column 0 is never reached through this enum.
     ''' Renumbering a member changes which column of grd it names.
@@ -40,9 +50,15 @@ Partial Public Class frmServiceCategory
     End Sub
 
     Public Sub CreateNew() Implements Interfaces.IDataEntry.CreateNew
+        StatutoryMasterRows.Clear(Fields, grd)
+        ID = 0
+        cmbUnderView.SelectedIndex = -1
     End Sub
 
     Public Sub DeleteEntry() Implements Interfaces.IDataEntry.DeleteEntry
+        If Val(ID) = 0 Then Return
+        StatutoryMasterRows.Delete(Table, CInt(ID))
+        FillUnderViewCombo()
     End Sub
 
     Public Sub PrintDirect() Implements Interfaces.IDataEntry.PrintDirect
@@ -52,6 +68,14 @@ Partial Public Class frmServiceCategory
     End Sub
 
     Public Function Save() As Boolean Implements Interfaces.IDataEntry.Save
+        If Trim(txtName.Text) = "" Then
+            ShowRequiredFieldErrorBalloon(txtName)
+            Return False
+        End If
+        ClearError(txtName)
+        ID = StatutoryMasterRows.Save(Table, CInt(Val(ID)), Fields, grd, GetType(ECOL))
+        FillUnderViewCombo()
+        Return True
     End Function
 
     Public Function SaveAs() As Boolean Implements Interfaces.IDataEntry.SaveAs
@@ -67,10 +91,10 @@ Partial Public Class frmServiceCategory
 
 #Region " Form Events "
 
-    ''' <summary>
-    ''' With no Handles clause, this runs only when attached with AddHandler.
-    ''' </summary>
-    Private Sub frmServiceCategory_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmServiceCategory_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        InitializeGrid()
+        FillUnderViewCombo()
+        CreateNew()
     End Sub
 #End Region
 
@@ -80,18 +104,32 @@ Partial Public Class frmServiceCategory
     ''' This overrides the MasterBaseNew handler, so the base version runs only if this body calls
     ''' MyBase.
     ''' </summary>
-    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbUnderView.SelectedIndexChanged
+        If mLoadingData OrElse cmbUnderView.SelectedIndex < 0 OrElse Not IsNumeric(cmbUnderView.SelectedValue) Then Return
+        FillServiceCategoryData(CStr(cmbUnderView.SelectedValue))
     End Sub
 #End Region
 
 #Region " Helper Functions "
+    ''' <summary>The saved records, to pick one for altering (the one on screen selected).</summary>
     Private Sub FillUnderViewCombo()
+        mLoadingData = True
+        cmbUnderView.DisplayMember = "Name"
+        cmbUnderView.ValueMember = "ID"
+        cmbUnderView.DataSource = StatutoryMasterRows.List(Table)
+        If Val(ID) = 0 Then cmbUnderView.SelectedIndex = -1 Else cmbUnderView.SelectedValue = CInt(ID)
+        mLoadingData = False
     End Sub
 
     Private Sub InitializeGrid()
+        StatutoryMasterRows.InitializeGrid(grd, GetType(ECOL))
     End Sub
 
     Private Sub FillServiceCategoryData(ByVal ServiceCategoryID As String)
+        StatutoryMasterRows.Show(Table, CInt(ServiceCategoryID), Fields, grd, GetType(ECOL))
+        ID = CInt(ServiceCategoryID)
+        ModeCA = eSaveModeType.Alter
+        IsAddMode = False
     End Sub
 
 #End Region

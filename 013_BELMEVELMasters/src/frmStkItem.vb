@@ -133,7 +133,7 @@ Partial Public Class frmStkItem
         End Try
 
         ' A screen opened on a saved item (MasterFactory.Show with its ID) shows that item to alter.
-        If ID IsNot Nothing AndAlso Val(ID) <> 0 Then ShowStockItem(CInt(ID))
+        If ID IsNot Nothing AndAlso Val(ID) <> 0 Then ShowStockItem(CInt(ID)) Else CreateNew()
     End Sub
 #End Region
 
@@ -318,8 +318,13 @@ Partial Public Class frmStkItem
     ''' Overrides the base form's handler for a change of the stock group selection, so the
     ''' batch-wise option is re-evaluated whenever the group changes.
     ''' </summary>
-    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbUnderView.SelectedIndexChanged
         setStateOfMaintainBatchwise()
+        ' An item picked in the list is opened for altering.
+        If mLoadingData OrElse cmbUnderView.SelectedIndex < 0 OrElse Not IsNumeric(cmbUnderView.SelectedValue) OrElse CInt(cmbUnderView.SelectedValue) <= 0 Then Return
+        ShowStockItem(CInt(cmbUnderView.SelectedValue))
+        ModeCA = eSaveModeType.Alter
+        IsAddMode = False
     End Sub
 
 #End Region
@@ -801,10 +806,13 @@ Partial Public Class frmStkItem
 #End Region
 
 #Region " FillcmbUnderviewCombo "
+    ''' <summary>The saved items, to pick one for altering.</summary>
     Private Sub FillcmbUnderviewCombo()
-
-
-      End Sub
+        mLoadingData = True
+        FillUnderViewCombo("SELECT ID, Name FROM tblStockItem ORDER BY Name", "Name", "ID")
+        cmbUnderView.SelectedIndex = -1
+        mLoadingData = False
+    End Sub
 #End Region
 
 #Region " FillCostingMethod "
@@ -927,6 +935,12 @@ Partial Public Class frmStkItem
 #Region " Save "
 
     Public Function Save() As Boolean Implements IDataEntry.Save
+        If Len(Trim(txtName.Text)) = 0 Then
+            ShowRequiredFieldErrorBalloon(txtName)
+            txtName.Focus()
+            Return False
+        End If
+        ClearError(txtName)
         stockItem.Name = txtName.Text
         stockItem.PartNumber = txtPartNo.Text
         stockItem.Description = txtDesc.Text
@@ -943,6 +957,9 @@ Partial Public Class frmStkItem
         stockItem.TrackSerialNumbers = chkTrackSerialNumbers.Checked
         stockItem.Save()
         LastSavedRecordID = stockItem.PrimaryKey
+        ID = stockItem.PrimaryKey
+        FillcmbUnderviewCombo()
+        cmbUnderView.SelectedValueSilent = stockItem.PrimaryKey
         Return True
     End Function
 
@@ -960,6 +977,11 @@ Partial Public Class frmStkItem
 
     Public Sub CreateNew() Implements IDataEntry.CreateNew
         stockItem = New StockItemView().CreateStockItem()
+        ID = 0
+        For Each box As Control In New Control() {txtName, txtPartNo, txtDesc, txtRemarks, txtQuantity, txtOpRate, txtRateValue}
+            box.Text = ""
+        Next
+        cmbUnderView.SelectedIndex = -1
     End Sub
 
 #End Region
@@ -967,7 +989,9 @@ Partial Public Class frmStkItem
 #Region " DeleteEntry "
 
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
+        If stockItem.PrimaryKey = 0 Then Return
         stockItem.Delete()
+        FillcmbUnderviewCombo()
     End Sub
 
 #End Region

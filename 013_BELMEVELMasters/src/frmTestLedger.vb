@@ -263,6 +263,7 @@ Partial Public Class frmTestLedger
 
         ' Naming Temporary Pass till combo boxes are changing indexe
         ledger.Name = "Ledger"
+        txtName.Text = ""
 
         FillCalcMethodCombo()
         setCalcutationDetails()
@@ -446,6 +447,7 @@ Partial Public Class frmTestLedger
         Else
             RDo.MasterID = CStr(Constants.PRIMARYCONNECTIONID)
             CreateOrAlterMode = True
+            CreateNew()
         End If
     End Sub
 
@@ -828,6 +830,11 @@ Partial Public Class frmTestLedger
     Public Function SaveImplementation() As Boolean
 
         Dim temp As String
+        If txtName.Text.Trim() = "" Then
+            ShowRequiredFieldErrorBalloon(txtName)
+            txtName.Focus()
+            Return False
+        End If
         If (ledger.Name <> txtName.Text) Then
             temp = New DBMisc().ExecuteQueryReturnField("SELECT Name FROM Ledger WHERE Name = @p0", txtName.Text)
             If Not temp Is Nothing Then
@@ -839,6 +846,11 @@ Partial Public Class frmTestLedger
         If cmbGroups.SelectedValue IsNot Nothing Then ledger.ParentID = CInt(cmbGroups.SelectedValue)
         ledger.Save()
         LastSavedRecordID = ledger.ID
+        ClearError(txtName)
+        AttachFormEvents = False
+        FillUnderViewCombo("SELECT ID, Name FROM Ledger ORDER BY Name", "Name", "ID")
+        cmbUnderView.SelectedValue = ledger.ID
+        AttachFormEvents = True
         Return True
     End Function
 

@@ -26,7 +26,7 @@ namespace SqlServer
     {
         public static List<Tok> Lex(string s)
         {
-            var list = new List<Tok>(); int i = 0, n = s.Length;
+            var list = new List<Tok>(); int i = 0, n = s.Length, calls = 0;
             while (i < n)
             {
                 char c = s[i];
@@ -36,6 +36,10 @@ namespace SqlServer
                 int start = i; Tok t;
                 if ((c == 'N' || c == 'n') && i + 1 < n && s[i + 1] == '\'') { i++; t = ReadString(s, ref i); }
                 else if (c == '\'') t = ReadString(s, ref i);
+                // Jet's call spelling Name[arg, ...] (no blank before the bracket, arguments not a plain
+                // name, unlike the alias in NULL[Name]): Name(arg, ...)
+                else if (c == '[' && list.Count > 0 && list[list.Count - 1].Kind == TokKind.Word && list[list.Count - 1].End == i && IsCall(s, i)) { t = new Tok(TokKind.Op, "("); i++; calls++; }
+                else if (c == ']' && calls > 0) { t = new Tok(TokKind.Op, ")"); i++; calls--; }
                 else if (c == '[') { int e = s.IndexOf(']', i); if (e < 0) e = n - 1; t = new Tok(TokKind.Quoted, s.Substring(i + 1, e - i - 1)); i = e + 1; }
                 else if (c == '"') { int e = s.IndexOf('"', i + 1); if (e < 0) e = n - 1; t = new Tok(TokKind.Quoted, s.Substring(i + 1, e - i - 1)); i = e + 1; }
                 else if (c == '0' && i + 1 < n && (s[i + 1] == 'x' || s[i + 1] == 'X')) { i += 2; while (i < n && Uri.IsHexDigit(s[i])) i++; t = new Tok(TokKind.Hex, s.Substring(start + 2, i - start - 2)); }
@@ -69,6 +73,12 @@ namespace SqlServer
                 t.Pos = start; t.End = i; list.Add(t);
             }
             return list;
+        }
+
+        static bool IsCall(string s, int open)
+        {
+            int e = s.IndexOf(']', open);
+            return e > 0 && s.IndexOfAny(new[] { ',', '[', '(', '\'' }, open + 1, e - open - 1) >= 0;
         }
 
         static bool IsIdent(char c) { return char.IsLetterOrDigit(c) || c == '_' || c == '#' || c == '$'; }

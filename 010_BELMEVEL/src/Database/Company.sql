@@ -1301,3 +1301,67 @@ CREATE VIEW tmpCancelledvch AS SELECT * FROM Vouchers WHERE IsCancelled = 1
 GO
 CREATE VIEW tmpVchType AS SELECT VoucherTypesID AS Type_ID, Name FROM VoucherTypes
 GO
+
+-- w12 (013 masters M1-M16): the rates-of-exchange screen's currency tables (013 frmRateOfExchange.GetFillSQL:
+-- tblStatutoryCurrency, tblCurrencySymbol, tblCurrencyFormat over tblCurrency, the standard rate its latest
+-- StandardExchangeRate) and its functions: VaryCurr, a currency's change on a date (its buying rate that day
+-- less the standard rate, else the standard rate less its selling rate), VarCurr (the currency is in use that
+-- day) and NZero (no negative rate).
+CREATE VIEW tblStatutoryCurrency AS SELECT Currency_ID AS pkCurID, Currency_ID AS CurrencySymbol, (SELECT TOP 1 s.MultiplyRate FROM StandardExchangeRate s WHERE s.CurrencyID = tblCurrency.Currency_ID ORDER BY s.ExchangeDate DESC) AS Exchange_Rate, CAST(NULL AS datetime) AS [From], CAST(NULL AS datetime) AS Upto FROM tblCurrency
+GO
+CREATE VIEW tblCurrencySymbol AS SELECT Currency_ID AS pkSymbolID, Currency_Name AS Currency_Symbol, sCurrencyName AS Currency_Formal, sCurrencyCode AS ISOCode FROM tblCurrency
+GO
+CREATE VIEW tblCurrencyFormat AS SELECT Currency_ID AS pkFormatID, Currency_ID AS Fk_CurrSymbolID, 0 AS NEGATIVE_CURR_SYM_POS, IsSuffix AS NO_SYM_PRECEDES, 0 AS NO_NEG_SIGN_POS, CAST(',' AS nvarchar(5)) AS THOUSAND_SEPARATOR, DecimalPlaces AS DECIMAL_PLACES FROM tblCurrency
+GO
+CREATE FUNCTION VaryCurr (@CurrencyID int, @Day datetime) RETURNS decimal(18,6) AS
+BEGIN
+    DECLARE @std decimal(18,6), @buy decimal(18,6), @sell decimal(18,6)
+    SELECT @std = ISNULL((SELECT TOP 1 MultiplyRate FROM StandardExchangeRate WHERE CurrencyID = @CurrencyID ORDER BY ExchangeDate DESC), 0)
+    SELECT @buy = (SELECT TOP 1 MultiplyRate FROM BuyingExchangeRate WHERE CurrencyID = @CurrencyID AND DATEDIFF(day, ExchangeDate, @Day) = 0)
+    SELECT @sell = (SELECT TOP 1 MultiplyRate FROM SellingExchangeRate WHERE CurrencyID = @CurrencyID AND DATEDIFF(day, ExchangeDate, @Day) = 0)
+    IF @buy IS NOT NULL RETURN @buy - @std
+    IF @sell IS NOT NULL RETURN @std - @sell
+    RETURN 0
+END
+GO
+CREATE FUNCTION VarCurr (@CurrencyID int, @Day datetime) RETURNS bit AS
+BEGIN
+    RETURN 1
+END
+GO
+CREATE FUNCTION NZero (@Value decimal(18,6)) RETURNS decimal(18,6) AS
+BEGIN
+    IF @Value < 0 RETURN 0
+    RETURN @Value
+END
+GO
+-- w12: the statutory masters' records and rate rows (013 StatutoryMasterRows: a screen's text fields and
+-- its rate grid's columns); service categories are the ledger's service tax categories (ServiceTaxCategory).
+CREATE TABLE NatureOfGoods (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, Section nvarchar(50) NULL, PaymentCode nvarchar(50) NULL)
+GO
+CREATE TABLE NatureOfGoodsRate (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, MasterID int NULL, CollecteeType nvarchar(255) NULL, ApplicableFrom nvarchar(50) NULL, ExemptionLimit nvarchar(50) NULL, Rate nvarchar(50) NULL)
+GO
+CREATE TABLE NatureOfPayments (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, Section nvarchar(50) NULL, PaymentCode nvarchar(50) NULL)
+GO
+CREATE TABLE NatureOfPaymentsRate (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, MasterID int NULL, DeducteeType nvarchar(255) NULL, ApplicableFrom nvarchar(50) NULL, ExemptionLimit nvarchar(50) NULL, Rate nvarchar(50) NULL)
+GO
+ALTER TABLE ServiceTaxCategory ADD Code nvarchar(50) NULL
+GO
+ALTER TABLE ServiceTaxCategory ADD CategoryCode nvarchar(50) NULL
+GO
+ALTER TABLE ServiceTaxCategory ADD AccountingCode nvarchar(50) NULL
+GO
+CREATE TABLE ServiceTaxCategoryRate (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, MasterID int NULL, ApplicableFrom nvarchar(50) NULL, Abatement nvarchar(50) NULL, NotificationNo nvarchar(50) NULL, ServiceTaxRate nvarchar(50) NULL, CessRate nvarchar(50) NULL, SecCessRate nvarchar(50) NULL)
+GO
+CREATE TABLE DeducteeType (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, ResidentialStatus nvarchar(100) NULL, DeducteeStatus nvarchar(100) NULL)
+GO
+CREATE TABLE DeducteeTypeRate (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, MasterID int NULL, ApplicableFrom nvarchar(50) NULL, SurchargeExemptionLimit nvarchar(50) NULL, Surcharge nvarchar(50) NULL, AddlSurchargeCess nvarchar(50) NULL, AddlEducationCess nvarchar(50) NULL)
+GO
+CREATE TABLE FBTAssesseeType (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, ResidentialStatus nvarchar(100) NULL, CollecteeStatus nvarchar(100) NULL)
+GO
+CREATE TABLE FBTAssesseeTypeRate (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, MasterID int NULL, ApplicableFrom nvarchar(50) NULL, RateOfFBT nvarchar(50) NULL, Surcharge nvarchar(50) NULL, AddlSurchargeCess nvarchar(50) NULL, AddlEducationCess nvarchar(50) NULL)
+GO
+CREATE TABLE FBTCategory (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, Section nvarchar(50) NULL, PaymentCode nvarchar(50) NULL)
+GO
+CREATE TABLE FBTCategoryRate (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, MasterID int NULL, AssesseeCategory nvarchar(255) NULL, ApplicableFrom nvarchar(50) NULL, EligiblePercentage nvarchar(50) NULL)
+GO
