@@ -699,11 +699,13 @@ Partial Public Class ItemAttribute
         Return False
     End Function
 
+    ''' <summary>A template needs a name.</summary>
     Public Overrides Function IsValid() As Boolean
-        Return False
+        Return ItemAttributeName.Trim() <> ""
     End Function
 
     Public Overrides Sub Delete()
+        MyBase.Delete()
     End Sub
 
     ''' <summary>Writes the template's row (a new one is inserted and takes its key).</summary>

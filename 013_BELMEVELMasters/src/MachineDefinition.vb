@@ -371,15 +371,22 @@ Public Class MachineDefinition
 
 #Region "Methods"
 
+    ''' <summary>The definition's key in MACHINE_DEFINITION (0 until it is stored).</summary>
+    Public Property MACHINE_DEFINITION_ID As Integer
+
+    ''' <summary>Deletes the definition's row.</summary>
     Public Overrides Sub Delete()
-
-
+        CompanyConnect.execute("DELETE FROM MACHINE_DEFINITION WHERE MACHINE_DEFINITION_ID = @p0", MACHINE_DEFINITION_ID)
     End Sub
     Public Overrides Function IsValid() As Boolean
 
     End Function
+    ''' <summary>Writes the definition's columns (those of its GENERIC_MASTER element) over its row.</summary>
     Public Overrides Sub Save()
-
+        Dim columns As List(Of XAttribute) = XElement.Parse(INSERT_GENERIC_MASTER()).Attributes().Where(Function(a) a.Name.LocalName <> "TABLE").ToList()
+        Dim values As List(Of Object) = columns.Select(Function(a) If(a.Value = "", DBNull.Value, CObj(a.Value))).ToList()
+        values.Add(MACHINE_DEFINITION_ID)
+        CompanyConnect.execute("UPDATE MACHINE_DEFINITION SET " & String.Join(", ", columns.Select(Function(a, i) a.Name.LocalName & " = @p" & i)) & " WHERE MACHINE_DEFINITION_ID = @p" & columns.Count, values.ToArray())
     End Sub
     Public Sub SaveAs(ByVal newName As String) Implements IMachineDefinition.SaveAs
 

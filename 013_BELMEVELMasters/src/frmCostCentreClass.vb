@@ -218,8 +218,12 @@ Public Class frmCostCentreClass
 #End Region
 
 #Region " Fill Controls "
+    ''' <summary>The saved classes, to pick one for altering (the one on screen selected).</summary>
     Private Sub FillUnderviewCombo()
-
+        mLoadingData = True
+        MyBase.FillUnderViewCombo("SELECT " & TABLE_COST_CENTRE_CLASSES_ALIAS & " AS ID, " & F_COSTCENTRE_CLASS_NAME & " AS Name FROM " & TABLE_COST_CENTRE_CLASSES & " ORDER BY " & F_COSTCENTRE_CLASS_NAME, "Name", "ID")
+        If LastSavedRecordID > 0 Then cmbUnderView.SelectedValue = LastSavedRecordID Else cmbUnderView.SelectedIndex = -1
+        mLoadingData = False
     End Sub
 #End Region
 
@@ -231,8 +235,15 @@ Public Class frmCostCentreClass
     ''' <param name="eventSender">The event sender object</param>
     ''' <param name="eventArgs">Event Args</param>
     ''' <remarks></remarks>
-    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-
+    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbUnderView.SelectedIndexChanged
+        If mLoadingData OrElse cmbUnderView.SelectedIndex < 0 OrElse Not IsNumeric(cmbUnderView.SelectedValue) Then Return
+        ' A class picked in the list is opened for altering.
+        LastSavedRecordID = CInt(cmbUnderView.SelectedValue)
+        ID = LastSavedRecordID
+        txtCCClassName.Text = cmbUnderView.Text
+        ToggleCreateMode(False)
+        ModeCA = eSaveModeType.Alter
+        IsAddMode = False
     End Sub
 
     Private Sub txtCCClassName_ProcessTabKey(ByVal forward As Boolean)
@@ -255,7 +266,11 @@ Public Class frmCostCentreClass
     ''' <summary>Stores the class under its name (a new class, or the one on screen renamed).</summary>
     Public Function Save() As Boolean Implements IDataEntry.Save
         Dim name As String = txtCCClassName.Text.Trim
-        If name = "" Then Return False
+        If name = "" Then
+            ShowRequiredFieldErrorBalloon(txtCCClassName)
+            Return False
+        End If
+        ClearError(txtCCClassName)
         Dim db As New DBMisc
         Dim other As Object = db.ExecuteQueryReturnField("SELECT " & TABLE_COST_CENTRE_CLASSES_ALIAS & " FROM " & TABLE_COST_CENTRE_CLASSES & " WHERE " & F_COSTCENTRE_CLASS_NAME & " = @p0", name)
         If other IsNot Nothing AndAlso Not IsDBNull(other) AndAlso CInt(other) <> LastSavedRecordID Then
@@ -268,6 +283,9 @@ Public Class frmCostCentreClass
             LastSavedRecordID = CInt(db.ExecuteQueryReturnField("INSERT INTO " & TABLE_COST_CENTRE_CLASSES & " (" & F_COSTCENTRE_CLASS_NAME & ") VALUES (@p0); SELECT SCOPE_IDENTITY()", name))
         End If
         ID = LastSavedRecordID
+        ' A saved class can be renamed.
+        ToggleCreateMode(False)
+        FillUnderviewCombo()
         Return True
     End Function
 
@@ -286,11 +304,13 @@ Public Class frmCostCentreClass
         LastSavedRecordID = 0
         ID = Nothing
         ToggleCreateMode(True)
+        cmbUnderView.SelectedIndex = -1
     End Sub
-
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
-
-
+        If LastSavedRecordID = 0 Then Return
+        Call New DBMisc().ExecSQLQuery("DELETE FROM " & TABLE_COST_CENTRE_CLASSES & " WHERE " & TABLE_COST_CENTRE_CLASSES_ALIAS & " = @p0", LastSavedRecordID)
+        LastSavedRecordID = 0
+        FillUnderviewCombo()
     End Sub
 
     Public Sub PrintDirect() Implements IDataEntry.PrintDirect

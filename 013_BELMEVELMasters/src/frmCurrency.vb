@@ -188,7 +188,13 @@ Public Class frmCurrency
         txtCurrencySymbol.Focus()
     End Sub
 
+    ''' <summary>Deletes the currency on screen and its dated rates.</summary>
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
+        If entityCurrency Is Nothing OrElse entityCurrency.PrimaryKey = 0 Then Return
+        For Each table As String In New String() {"StandardExchangeRate", "SellingExchangeRate", "BuyingExchangeRate"}
+            CompanyConnect.execute("DELETE FROM " & table & " WHERE CurrencyID = @p0", entityCurrency.PrimaryKey)
+        Next
+        entityCurrency.Delete()
     End Sub
 
     Private Sub PrintDirect() Implements IDataEntry.PrintDirect
@@ -205,7 +211,12 @@ Public Class frmCurrency
 
     ''' <summary>Writes the screen's currency (symbol, formal name, how amounts are written) to the company.</summary>
     Private Function InternalSave() As Boolean
-        If txtCurrencySymbol.Text.Trim = "" Then txtCurrencySymbol.Focus() : Return False
+        If txtCurrencySymbol.Text.Trim = "" Then
+            ShowRequiredFieldErrorBalloon(txtCurrencySymbol)
+            txtCurrencySymbol.Focus()
+            Return False
+        End If
+        ClearError(txtCurrencySymbol)
         entityCurrency.Name = txtCurrencySymbol.Text.Trim
         entityCurrency.Symbol = txtCurrencySymbol.Text.Trim
         entityCurrency.FormalName = txtFormalName.Text.Trim
@@ -231,6 +242,16 @@ Public Class frmCurrency
     End Function
 
     Public Function SaveAs() As Boolean Implements IDataEntry.SaveAs
+    End Function
+
+    ''' <summary>
+    ''' A date typed in a rate grid: day first, as the program's date boxes take dates (01-04-2024 is
+    ''' 1 April), else as the culture reads it; Nothing when it is no date.
+    ''' </summary>
+    Private Shared Function TypedDate(ByVal text As String) As Object
+        Dim d As Date
+        If Date.TryParseExact(text.Trim(), New String() {"d/M/yyyy", "d-M-yyyy", "d.M.yyyy", "yyyy-M-d"}, Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, d) OrElse Date.TryParse(text, d) Then Return d
+        Return Nothing
     End Function
 
     Private Function CheckVoucherEntry() As Boolean
@@ -306,21 +327,21 @@ Public Class frmCurrency
     ''' <summary>Stores the dated rates typed in the standard, selling and buying grids for the saved currency.</summary>
     Private Sub MapExchangeRates()
         For r As Integer = iStartRow To grdStdRate.RowCount
-            If Not IsDate(grdStdRate(r, ESTDCOL.Date).Text) OrElse Not IsNumeric(grdStdRate(r, ESTDCOL.Rate).Text) Then Continue For
+            If TypedDate(grdStdRate(r, ESTDCOL.Date).Text) Is Nothing OrElse Not IsNumeric(grdStdRate(r, ESTDCOL.Rate).Text) Then Continue For
             Dim rate As StandardExchangeRate = CType(entityCurrency.CreateStandardExchangeRateRow(), StandardExchangeRate)
-            rate.ExchangeDate = CDate(grdStdRate(r, ESTDCOL.Date).Text) : rate.Rate = CDec(grdStdRate(r, ESTDCOL.Rate).Text)
+            rate.ExchangeDate = CDate(TypedDate(grdStdRate(r, ESTDCOL.Date).Text)) : rate.Rate = CDec(grdStdRate(r, ESTDCOL.Rate).Text)
             rate.Save(entityCurrency.PrimaryKey)
         Next
         For r As Integer = iStartRow To grdSellingRate.RowCount
-            If Not IsDate(grdSellingRate(r, ECOL.Date).Text) OrElse Not IsNumeric(grdSellingRate(r, ECOL.Rate).Text) Then Continue For
+            If TypedDate(grdSellingRate(r, ECOL.Date).Text) Is Nothing OrElse Not IsNumeric(grdSellingRate(r, ECOL.Rate).Text) Then Continue For
             Dim rate As SellingExchangeRate = CType(entityCurrency.CreateSellingExchangeRateRow(), SellingExchangeRate)
-            rate.ExchangeDate = CDate(grdSellingRate(r, ECOL.Date).Text) : rate.Rate = CDec(grdSellingRate(r, ECOL.Rate).Text)
+            rate.ExchangeDate = CDate(TypedDate(grdSellingRate(r, ECOL.Date).Text)) : rate.Rate = CDec(grdSellingRate(r, ECOL.Rate).Text)
             rate.Save(entityCurrency.PrimaryKey)
         Next
         For r As Integer = iStartRow To grdBuyingRate.RowCount
-            If Not IsDate(grdBuyingRate(r, ECOL.Date).Text) OrElse Not IsNumeric(grdBuyingRate(r, ECOL.Rate).Text) Then Continue For
+            If TypedDate(grdBuyingRate(r, ECOL.Date).Text) Is Nothing OrElse Not IsNumeric(grdBuyingRate(r, ECOL.Rate).Text) Then Continue For
             Dim rate As BuyingExchangeRate = CType(entityCurrency.CreateBuyingExchangeRateRow(), BuyingExchangeRate)
-            rate.ExchangeDate = CDate(grdBuyingRate(r, ECOL.Date).Text) : rate.Rate = CDec(grdBuyingRate(r, ECOL.Rate).Text)
+            rate.ExchangeDate = CDate(TypedDate(grdBuyingRate(r, ECOL.Date).Text)) : rate.Rate = CDec(grdBuyingRate(r, ECOL.Rate).Text)
             rate.Save(entityCurrency.PrimaryKey)
         Next
     End Sub

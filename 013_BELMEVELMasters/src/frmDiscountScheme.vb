@@ -200,11 +200,24 @@ Friend Class frmDiscountScheme
     ''' (type of scheme: rate of discount when the type says so, else free quantity).
     ''' </summary>
     Public Function Save() As Boolean Implements IDataEntry.Save
-        If txtName.Text.Trim = "" Then txtName.Focus() : Return False
+        If txtName.Text.Trim = "" Then
+            ShowRequiredFieldErrorBalloon(txtName)
+            txtName.Focus()
+            Return False
+        End If
+        ClearError(txtName)
         grd.SaveGrid()
         Dim db As New DBMisc
-        Dim schemeID As Integer = CInt(db.ExecuteQueryReturnField("INSERT INTO DiscountScheme (Name) VALUES (@p0); SELECT SCOPE_IDENTITY()", txtName.Text.Trim))
+        Dim schemeID As Integer = LastSavedRecordID
+        ' A saved scheme (altered) keeps its key and gets its detail rows anew.
+        If ModeCA = eSaveModeType.Alter AndAlso schemeID > 0 Then
+            db.ExecSQLQuery("UPDATE DiscountScheme SET Name = @p0 WHERE DiscountSchemeID = @p1", txtName.Text.Trim, schemeID)
+            db.ExecSQLQuery("DELETE FROM DiscountSchemeDetail WHERE DiscountSchemeID = @p0", schemeID)
+        Else
+            schemeID = CInt(db.ExecuteQueryReturnField("INSERT INTO DiscountScheme (Name) VALUES (@p0); SELECT SCOPE_IDENTITY()", txtName.Text.Trim))
+        End If
         For r As Integer = iStartRow To grd.RowCount
+            If grd(r, ECOL.SchemeItem).Text.Trim = "" Then Continue For
             Dim item As Object = db.ExecuteQueryReturnField("SELECT ID FROM tblStockItem WHERE Name = @p0", grd(r, ECOL.SchemeItem).Text.Trim)
             If item Is Nothing OrElse IsDBNull(item) Then Continue For
             Dim scheme As eDiscountScheme = If(grd(r, ECOL.TypeOfScheme).Text.StartsWith("Rate", StringComparison.OrdinalIgnoreCase), eDiscountScheme.RateOfDiscount, eDiscountScheme.FreeQuantity)
@@ -239,10 +252,16 @@ Friend Class frmDiscountScheme
         MyBase.CreateNew()
         ID = Nothing
         txtName.Text = ""
+        LastSavedRecordID = 0
         GridLoad()
     End Sub
+    ''' <summary>Deletes the scheme on screen and its detail rows.</summary>
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
-
+        If LastSavedRecordID = 0 Then Return
+        Dim db As New DBMisc
+        db.ExecSQLQuery("DELETE FROM DiscountSchemeDetail WHERE DiscountSchemeID = @p0", LastSavedRecordID)
+        db.ExecSQLQuery("DELETE FROM DiscountScheme WHERE DiscountSchemeID = @p0", LastSavedRecordID)
+        LastSavedRecordID = 0
     End Sub
 
     Public Sub PrintDirect() Implements IDataEntry.PrintDirect

@@ -96,6 +96,11 @@ Partial Public Class frmLCMaster
 
     End Sub
     Private Function InternalSave() As Boolean
+        If Trim(txtName.Text) = "" Then
+            ShowRequiredFieldErrorBalloon(txtName)
+            Return False
+        End If
+        ClearError(txtName)
         Try
             sLCMaster.LCName = txtName.Text
             sLCMaster.MaintainIndentInformation = chkIndentInformation.Checked

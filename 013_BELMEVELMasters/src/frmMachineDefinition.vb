@@ -431,6 +431,7 @@ Public Class frmMachineDefinition
             .MAINTENANCE_VARIABLE_OH_PER = cboMaintenanceVariableOverheadValuePer.Text
             .MAINTENANCE_VARIABLE_OH_EFFECTIVE_DATE = GetDateString(dtMaintenanceVariableOverheadEffectiveDate.Value)
 
+            CType(obj, MachineDefinition).MACHINE_DEFINITION_ID = LastSavedRecordID
             .Save()
 
             Return True
@@ -500,6 +501,7 @@ Public Class frmMachineDefinition
         ' The master message becomes the machine's row: its table, its attributes the columns.
         Dim msg As XElement = XElement.Parse(genericMST)
         CompanyConnect.insert(msg.@TABLE, msg.Attributes().Where(Function(a) a.Name.LocalName <> "TABLE").ToDictionary(Function(a) a.Name.LocalName, Function(a) a.Value))
+        LastSavedRecordID = CInt(New DBMisc().ExecuteQueryReturnField("SELECT MAX(MACHINE_DEFINITION_ID) FROM MACHINE_DEFINITION"))
         Return True
     End Function
 
@@ -509,7 +511,12 @@ Public Class frmMachineDefinition
 
         ' Update mode overwrites the loaded definition; otherwise a new record is created under
         ' the name typed.
-        If Not IsAddMode Then result = InternalSave() Else result = InternalSaveAs(txtMachineDefinition.Text)
+        If txtMachineDefinition.Text.Trim() = "" Then
+            ShowRequiredFieldErrorBalloon(txtMachineDefinition)
+            Return False
+        End If
+        ClearError(txtMachineDefinition)
+        If Not IsAddMode AndAlso LastSavedRecordID > 0 Then result = InternalSave() Else result = InternalSaveAs(txtMachineDefinition.Text)
 
         If Not result Then Return False
 
@@ -541,7 +548,10 @@ Public Class frmMachineDefinition
     End Sub
 
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
-
+        If LastSavedRecordID = 0 Then Return
+        Dim obj As New MachineDefinition With {.MACHINE_DEFINITION_ID = LastSavedRecordID}
+        obj.Delete()
+        LastSavedRecordID = 0
     End Sub
 #End Region
 

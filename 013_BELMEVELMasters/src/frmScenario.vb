@@ -66,7 +66,10 @@ Partial Friend Class frmScenario
 	Private Overloads Sub FillUnderviewCombo()
 		' Lists every scenario except the current one, then clears the form through
 		' ToggleCreateMode(True).
+		mLoadingData = True
 		FillUnderViewCombo("Select * from tblScenario Where PkSCenarioID Not IN(" & scenario.ID & ") Order By Name", "Name", "PkScenarioID")
+		cmbUnderView.SelectedIndex = -1
+		mLoadingData = False
 		ToggleCreateMode(True)
 	End Sub
 #End Region
@@ -110,11 +113,18 @@ Partial Friend Class frmScenario
 	End Function
 
 	'handles the index change event of the UnderView combo
-	Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbUnderView.SelectedIndexChanged
+		If mLoadingData OrElse Not IsNumeric(cmbUnderView.SelectedValue) Then Return
 		If Not cmbUnderView.Text = "" Then
 			scenario = TPPIAPI.Factory.CreateScenario(CInt(cmbUnderView.SelectedValue))
 			ToggleCreateMode(False)
 			FillIncludeExcludeList()
+			' The picked scenario's name and options are shown for altering.
+			txt_Name.Text = scenario.ScenarioName
+			For Each r As DataRow In ConWin.GetDataTable("SELECT IncludeAll, ExcludeAll, Tracking FROM tblScenario WHERE PkScenarioID = " & scenario.ID).Rows
+				Chk_Include.Checked = CBool(r("IncludeAll")) : Chk_Exclude.Checked = CBool(r("ExcludeAll")) : Chk_Tracking.Checked = CBool(r("Tracking"))
+			Next
+			ModeCA = eSaveModeType.Alter
 		End If
 	End Sub
 	Private Sub Chk_Include_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -254,6 +264,11 @@ Partial Friend Class frmScenario
 	''' </summary>
 	Private Function InternalSave() As Boolean
 
+		If txt_Name.Text.Trim() = "" Then
+			ShowRequiredFieldErrorBalloon(txt_Name)
+			Return False
+		End If
+		ClearError(txt_Name)
 		Dim strMissingPVTypes_Include As String = ""
 		Dim strMissingPVTypes_Exclude As String = ""
 
@@ -338,6 +353,8 @@ Partial Friend Class frmScenario
 		' them.
 		If Me.IsCreated = False Then Me.FillUnderviewCombo()
 		Me.cmbUnderView.SelectedValue = scenario.ID
+		' The screen is cleared for the next scenario, so the next save adds one.
+		scenario = TPPIAPI.Factory.CreateScenario(-1)
 
 
 		InternalSave = True

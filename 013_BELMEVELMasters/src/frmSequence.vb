@@ -257,9 +257,8 @@ Public Class frmSequence
             ' Setup GUI housekeeping status variables.
             MyBase.CreateNew()  'This calls the base class version not THIS function as if it was a recursive call.
 
-            ' CreateNew binds the same Sequence instance that was created in Load; no new object
-            ' is made for each new entry.
-            BindToSequenceObject(sequence)
+            ' Each new entry gets a new Sequence, so the next save adds a record.
+            BindToSequenceObject(New Sequence())
 
             'Determine state of ShowKeyFields flag then update the GUI's display and control state accordingly.
             cmbUnderView.Enabled = (Me.ShowKeyFields_Master <> Common.Enumerations.Enabled_Disabled.Enabled)
@@ -278,6 +277,11 @@ Public Class frmSequence
     ''' </summary>
     Private Function InternalSave() As Boolean
 
+        If txtSequenceNumber.Text.Trim() = "" Then
+            ShowRequiredFieldErrorBalloon(txtSequenceNumber)
+            Return False
+        End If
+        ClearError(txtSequenceNumber)
         Try
 
             BindToBusinessObject(sequence)
@@ -369,15 +373,11 @@ Public Class frmSequence
         If result = MsgBoxResult.No Then
             Exit Sub
         Else
-            ' Deletion runs only while cmbUnderView has focus; a Yes answer with focus elsewhere
-            ' deletes nothing and leaves the form as it was.
-            If cmbUnderView.Focused Then
-                sequence.Delete()
-                Button.CheckFormControls(Me)
-                ' After a delete the form is reset to a blank entry so that no controls remain
-                ' bound to the removed record.
-                CreateNew()
-            End If
+            sequence.Delete()
+            Button.CheckFormControls(Me)
+            ' After a delete the form is reset to a blank entry so that no controls remain
+            ' bound to the removed record.
+            CreateNew()
         End If
 
     End Sub

@@ -95,8 +95,17 @@ Partial Public Class frmStockItemAttributes
 #End Region
 
 
-    Private Sub frmStkItem_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub frmStkItem_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        FillTemplates()
+        CreateNew()
+    End Sub
 
+    ''' <summary>The saved templates, to pick one for altering.</summary>
+    Private Sub FillTemplates()
+        mLoadingData = True
+        FillUnderViewCombo("SELECT ItemAttributeID, Name FROM ItemAttribute ORDER BY Name", "Name", "ItemAttributeID")
+        cmbUnderView.SelectedIndex = -1
+        mLoadingData = False
     End Sub
 
 
@@ -265,9 +274,15 @@ Partial Public Class frmStockItemAttributes
     ''' Overrides the handler declared in MasterBaseNew, so this is the version that runs for this
     ''' form whenever the base class raises or calls it.
     ''' </summary>
-    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-
-
+    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbUnderView.SelectedIndexChanged
+        If mLoadingData OrElse cmbUnderView.SelectedIndex < 0 OrElse Not IsNumeric(cmbUnderView.SelectedValue) Then Return
+        ' A template picked in the list is opened for altering.
+        SIAttributes = CType(New ItemAttributeView().GetByPrimaryKey(CInt(cmbUnderView.SelectedValue)), IItemAttribute)
+        txtName.Text = SIAttributes.ItemAttributeName
+        txtDesc.Text = SIAttributes.Description
+        txtRemarks.Text = SIAttributes.Remarks
+        ModeCA = eSaveModeType.Alter
+        IsAddMode = False
     End Sub
 
     Private Sub setStateOfMaintainBatchwise()
@@ -583,10 +598,16 @@ Partial Public Class frmStockItemAttributes
 
     ''' <summary>Saves the template being entered: its name, description and remarks.</summary>
     Private Function InternalSave() As Boolean
+        If Trim(txtName.Text) = "" Then
+            ShowRequiredFieldErrorBalloon(txtName)
+            Return False
+        End If
+        ClearError(txtName)
         SIAttributes.ItemAttributeName = txtName.Text
         SIAttributes.Description = txtDesc.Text
         SIAttributes.Remarks = txtRemarks.Text
         SIAttributes.Save()
+        FillTemplates()
         Return True
     End Function
     Private Function InternalSaveAs(ByVal newName As String) As Boolean
@@ -602,9 +623,15 @@ Partial Public Class frmStockItemAttributes
     End Function
     Public Sub CreateNew() Implements IDataEntry.CreateNew
         SIAttributes = New ItemAttributeView().CreateStockItemAttribute()
+        txtName.Text = ""
+        txtDesc.Text = ""
+        txtRemarks.Text = ""
+        cmbUnderView.SelectedIndex = -1
     End Sub
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
-
+        If SIAttributes.PrimaryKey = 0 Then Return
+        SIAttributes.Delete()
+        FillTemplates()
     End Sub
 
 

@@ -385,8 +385,14 @@ Public Class frmVoucherType
         txtName.Text = ""
     End Sub
 
+    ''' <summary>Deletes the voucher type on screen with its prefixes, suffixes and restart numbering.</summary>
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
-
+        If ID Is Nothing OrElse Val(ID) <= 0 Then Return
+        Dim db As New DBMisc
+        For Each table As String In New String() {"VoucherPrefix", "VoucherSuffix", "VoucherRestartNumbering"}
+            db.ExecSQLQuery("DELETE FROM " & table & " WHERE VTypeID = @p0", CInt(ID))
+        Next
+        db.ExecSQLQuery("DELETE FROM VoucherType WHERE VoucherType_Id = @p0", CInt(ID))
     End Sub
 
     Private Sub PrintDirect() Implements IDataEntry.PrintDirect

@@ -326,6 +326,13 @@ Partial Public Class frmWorkCenter
     End Sub
 
     Public Function Save() As Boolean Implements IDataEntry.Save
+        ' The fields hand their values to the work centre as they are left (their Validating handlers).
+        ValidateChildren()
+        If workcenter.WorkCenterName.Trim() = "" Then
+            ShowRequiredFieldErrorBalloon(txtWorkCenter)
+            Return False
+        End If
+        ClearError(txtWorkCenter)
         workcenter.Save()
         LastSavedRecordID = CType(workcenter, WorkCenter).XWorkCenter
         Me.ID = LastSavedRecordID
@@ -342,6 +349,8 @@ Partial Public Class frmWorkCenter
     End Sub
 
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
+        If CType(workcenter, WorkCenter).XWorkCenter = 0 Then Return
+        workcenter.Delete()
     End Sub
 
     Public Function GetWindowID() As String Implements IWindowID.GetWindowID

@@ -15,6 +15,9 @@ Public Class MasterRecordsTests
 
     ''' <summary>Opens the master of window sWID in the main window and hands its screen to use.</summary>
     Private Shared Sub OnMaster(ByVal sWID As String, ByVal use As Action(Of Form))
+        Dim companies As New BELMEVEL.CompanyCollection
+        companies.OpenCompany("HomeCo", True)
+        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
         Dim main As MDIMain = MDIMain.DefInstance
         Try
             main.Show()
@@ -27,10 +30,12 @@ Public Class MasterRecordsTests
         Finally
             main.Hide()
             main.Dispose()
+            Singleton.BELMEVELInstance = Nothing
+            companies.Dispose()
         End Try
     End Sub
 
-    ''' <summary>Presses keys on f, answering Yes to every question it asks meanwhile.</summary>
+    ''' <summary>Presses keys on f, answering Yes to every question (or message) it shows meanwhile.</summary>
     Private Shared Sub PressYes(ByVal f As Form, ByVal keys As Keys)
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
@@ -56,33 +61,43 @@ Public Class MasterRecordsTests
         OnMaster(sWID, Sub(f)
                            Dim x As String = f.GetType().Name
                            Dim name As Control = CType(Field(f, nameBox), Control)
-                           Press(f, Keys.Alt Or Keys.C)
-                           name.Text = x & " One"
-                           If fill IsNot Nothing Then fill(f)
-                           Press(f, Keys.Control Or Keys.A)
-                           Assert.Equal(1, named(x & " One").Count)
-                           Dim id As Object = named(x & " One")(0)(0)
+                           Dim [step] As String = "create"
+                           Try
+                               PressYes(f, Keys.Alt Or Keys.C)
+                               name.Text = x & " One"
+                               If fill IsNot Nothing Then fill(f)
+                               PressYes(f, Keys.Control Or Keys.A)
+                               Assert.Equal(1, named(x & " One").Count)
+                               Dim id As Object = named(x & " One")(0)(0)
 
-                           name.Text = x & " One Mk2"
-                           Press(f, Keys.Control Or Keys.A)
-                           Assert.Equal(0, named(x & " One").Count)
-                           Assert.Equal(id, named(x & " One Mk2").Cast(Of DataRow)().Single()(0))
+                               [step] = "alter"
+                               name.Text = x & " One Mk2"
+                               PressYes(f, Keys.Control Or Keys.A)
+                               Assert.Equal(0, named(x & " One").Count)
+                               Assert.Equal(id, named(x & " One Mk2").Cast(Of DataRow)().Single()(0))
 
-                           Press(f, Keys.Alt Or Keys.C)
-                           Assert.Equal("", name.Text)
-                           name.Text = x & " Two"
-                           If fill IsNot Nothing Then fill(f)
-                           Press(f, Keys.Control Or Keys.A)
-                           Assert.Equal(1, named(x & " Two").Count)
-                           PressYes(f, Keys.Alt Or Keys.D)
-                           Assert.Equal(0, named(x & " Two").Count)
-                           Assert.Equal(1, named(x & " One Mk2").Count)
+                               [step] = "new"
+                               PressYes(f, Keys.Alt Or Keys.C)
+                               Assert.Equal("", name.Text)
+                               [step] = "second"
+                               name.Text = x & " Two"
+                               If fill IsNot Nothing Then fill(f)
+                               PressYes(f, Keys.Control Or Keys.A)
+                               Assert.Equal(1, named(x & " Two").Count)
+                               [step] = "delete"
+                               PressYes(f, Keys.Alt Or Keys.D)
+                               Assert.Equal(0, named(x & " Two").Count)
+                               Assert.Equal(1, named(x & " One Mk2").Count)
 
-                           Press(f, Keys.Alt Or Keys.C)
-                           Dim before As Integer = count()
-                           name.Text = ""
-                           Press(f, Keys.Control Or Keys.A)
-                           Assert.Equal(before, count())
+                               PressYes(f, Keys.Alt Or Keys.C)
+                               [step] = "empty name"
+                               Dim before As Integer = count()
+                               name.Text = ""
+                               PressYes(f, Keys.Control Or Keys.A)
+                               Assert.Equal(before, count())
+                           Catch ex As Exception
+                               Throw New Exception(x & " " & [step] & ": " & ex.Message, ex)
+                           End Try
                        End Sub)
     End Sub
 
@@ -115,5 +130,123 @@ Public Class MasterRecordsTests
                                           grd(2, 3).Text = "20"
                                       End Sub)
         Assert.Equal("20", db.Query("HomeCo", "SELECT r.EligiblePercentage FROM FBTCategoryRate r, FBTCategory c WHERE r.MasterID = c.ID AND c.Name = 'frmFBTCategory One Mk2' AND r.AssesseeCategory = 'Employees'").Rows.Cast(Of DataRow)().Single()(0))
+    End Sub
+
+    <Fact>
+    Public Sub ItemAttributeScreenCreatesAltersDeletesAndRefusesAnEmptyName()
+        CreateAlterDeleteRefuse(WID.Masters.Inventory.ItemAttributes, "txtName", "ItemAttribute", "ItemAttributeID")
+    End Sub
+
+    <Fact>
+    Public Sub VoucherTypeScreenCreatesAltersDeletesAndRefusesAnEmptyName()
+        CreateAlterDeleteRefuse(WID.Masters.Accounts.VoucherTypes, "txtName", "VoucherType", "VoucherType_Id")
+    End Sub
+
+    <Fact>
+    Public Sub CurrencyScreenCreatesAltersDeletesAndRefusesAnEmptySymbol()
+        CreateAlterDeleteRefuse(WID.Masters.Accounts.Currencies, "txtCurrencySymbol", "tblCurrency", "Currency_ID", "Currency_Name")
+    End Sub
+
+    <Fact>
+    Public Sub DiscountSchemeScreenCreatesAltersDeletesAndRefusesAnEmptyName()
+        CreateAlterDeleteRefuse(WID.Masters.Inventory.DiscountScheme, "txtName", "DiscountScheme", "DiscountSchemeID")
+    End Sub
+
+    <Fact>
+    Public Sub SmallInventoryMastersRefuseAnEmptyName()
+        Dim describe As Action(Of Form) = Sub(f) CType(Field(f, "txtDescription"), Control).Text = "described"
+        CreateAlterDeleteRefuse(WID.Masters.Inventory.Brand, "txtBrand", "tblBrand", "ID", fill:=describe)
+        CreateAlterDeleteRefuse(WID.Masters.Inventory.Manufacturer, "txtManufacturer", "tblManufacturer", "ID", fill:=describe)
+        CreateAlterDeleteRefuse(WID.Masters.Inventory.ExciseTypeOfDuty, "txtExciseTypeOfDuty", "tblExciseTypeOfDuty", "ID", fill:=describe)
+        CreateAlterDeleteRefuse(WID.Masters.POS.Tender, "txtName", "tblTender", "ID")
+    End Sub
+
+    <Fact>
+    Public Sub MachineDefinitionScreenCreatesAltersDeletesAndRefusesAnEmptyName()
+        CreateAlterDeleteRefuse(WID.Masters.ManufacturingProcess.MachineDefinition, "txtMachineDefinition", "MACHINE_DEFINITION", "MACHINE_DEFINITION_ID", "MACHINE_DEFINITION")
+    End Sub
+
+    <Fact>
+    Public Sub WorkCenterScreenCreatesAltersDeletesAndRefusesAnEmptyName()
+        CreateAlterDeleteRefuse(WID.Masters.ManufacturingProcess.WorkCenter, "txtWorkCenter", "WorkCenter", "ID")
+    End Sub
+
+    <Fact>
+    Public Sub SequenceScreenCreatesAltersDeletesAndRefusesAnEmptyNumber()
+        CreateAlterDeleteRefuse(WID.Masters.ManufacturingProcess.Sequence, "txtSequenceNumber", "[Sequence]", "ID", "SequenceNumber")
+    End Sub
+
+    <Fact>
+    Public Sub LCMasterScreenCreatesAltersDeletesAndRefusesAnEmptyName()
+        CreateAlterDeleteRefuse(WID.Masters.LCManagement.LCMaster, "txtName", "tblLCMaster", "iLCMasterId", "LCName")
+    End Sub
+
+    ''' <summary>A new class is named for the user (Class N, the name box locked); once saved it can be renamed.</summary>
+    <Fact>
+    Public Sub CostCentreClassScreenCreatesRenamesDeletesAndRefusesAnEmptyName()
+        Dim idOf As Func(Of String, DataRowCollection) = Function(n) db.Query("HomeCo", "SELECT CostCentreClassID FROM CostCentreClass WHERE Name = '" & n & "'").Rows
+        Dim count As Func(Of Integer) = Function() db.Query("HomeCo", "SELECT CostCentreClassID FROM CostCentreClass").Rows.Count
+        OnMaster(WID.Masters.Accounts.CostCentreClass,
+                 Sub(f)
+                     Dim name As Control = CType(Field(f, "txtCCClassName"), Control)
+                     Assert.False(name.Enabled)
+                     PressYes(f, Keys.Control Or Keys.A)
+                     Dim id As Object = idOf(name.Text).Cast(Of DataRow)().Single()(0)
+                     Assert.True(name.Enabled)
+                     name.Text = "Regional Classes"
+                     PressYes(f, Keys.Control Or Keys.A)
+                     Assert.Equal(id, idOf("Regional Classes").Cast(Of DataRow)().Single()(0))
+
+                     PressYes(f, Keys.Alt Or Keys.C)
+                     Dim second As String = name.Text
+                     Assert.StartsWith("Class ", second)
+                     PressYes(f, Keys.Control Or Keys.A)
+                     Assert.Equal(1, idOf(second).Count)
+                     PressYes(f, Keys.Alt Or Keys.D)
+                     Assert.Equal(0, idOf(second).Count)
+
+                     name.Text = ""
+                     Dim before As Integer = count()
+                     PressYes(f, Keys.Control Or Keys.A)
+                     Assert.Equal(before, count())
+                 End Sub)
+    End Sub
+
+    ''' <summary>A saved scenario clears the screen; one picked in the list is altered or deleted.</summary>
+    <Fact>
+    Public Sub ScenarioScreenCreatesAltersDeletesAndRefusesAnEmptyName()
+        Dim idOf As Func(Of String, DataRowCollection) = Function(n) db.Query("HomeCo", "SELECT PkScenarioID FROM tblScenario WHERE Name = '" & n & "'").Rows
+        Dim count As Func(Of Integer) = Function() db.Query("HomeCo", "SELECT PkScenarioID FROM tblScenario").Rows.Count
+        OnMaster(WID.Masters.Accounts.Scenarios,
+                 Sub(f)
+                     Dim name As Control = CType(Field(f, "txt_Name"), Control)
+                     Dim list As ComboBox = CType(Field(f, "cmbUnderView"), ComboBox)
+                     PressYes(f, Keys.Alt Or Keys.C)
+                     name.Text = "Forecast One"
+                     CType(Field(f, "Chk_Include"), CheckBox).Checked = True
+                     PressYes(f, Keys.Control Or Keys.A)
+                     Assert.Equal("", name.Text)
+                     PressYes(f, Keys.Alt Or Keys.C)
+                     name.Text = "Forecast Two"
+                     PressYes(f, Keys.Control Or Keys.A)
+                     Dim one As Integer = CInt(idOf("Forecast One").Cast(Of DataRow)().Single()(0))
+                     Dim two As Integer = CInt(idOf("Forecast Two").Cast(Of DataRow)().Single()(0))
+
+                     list.SelectedValue = one
+                     Assert.Equal("Forecast One", name.Text)
+                     name.Text = "Forecast One Rev"
+                     PressYes(f, Keys.Control Or Keys.A)
+                     Assert.Equal(one, CInt(idOf("Forecast One Rev").Cast(Of DataRow)().Single()(0)))
+                     Assert.True(CBool(db.Query("HomeCo", "SELECT IncludeAll FROM tblScenario WHERE PkScenarioID = " & one).Rows(0)(0)))
+
+                     list.SelectedValue = two
+                     PressYes(f, Keys.Alt Or Keys.D)
+                     Assert.Equal(0, idOf("Forecast Two").Count)
+
+                     PressYes(f, Keys.Alt Or Keys.C)
+                     Dim before As Integer = count()
+                     PressYes(f, Keys.Control Or Keys.A)
+                     Assert.Equal(before, count())
+                 End Sub)
     End Sub
 End Class
