@@ -132,6 +132,26 @@ Public Class SQLExpressHelper
         Return name
     End Function
 
+    ''' <summary>
+    ''' Detaches the database from the server: the server forgets it and its files stay in the
+    ''' folder where the server keeps them, which is returned (AttachDatabase takes them back).
+    ''' </summary>
+    Public Function DetachDatabase(ByVal name As String) As String
+        Dim folder As String
+        Using connection As New SqlClient.SqlConnection(ADODB.SqlServerSetting.ToSqlClient("Data Source=(local);User ID=sa;Integrated Security=SSPI;"))
+            connection.Open()
+            Dim query As New SqlCommand("SELECT f.physical_name FROM sys.master_files f JOIN sys.databases d ON d.database_id = f.database_id WHERE d.name = @name", connection)
+            query.Parameters.AddWithValue("@name", name)
+            folder = System.IO.Path.GetDirectoryName(CStr(query.ExecuteScalar()))
+            ' The program's own pooled connections to the database must not keep it in use.
+            SqlConnection.ClearAllPools()
+            Dim detach As New SqlCommand("sp_detach_db", connection) With {.CommandType = CommandType.StoredProcedure}
+            detach.Parameters.AddWithValue("@dbname", name)
+            detach.ExecuteNonQuery()
+        End Using
+        Return folder
+    End Function
+
     Private Sub ProgressEventHandler(ByVal sender As Object, ByVal e As Smo.PercentCompleteEventArgs)
         UpdateStatus(e.Percent)
     End Sub

@@ -516,6 +516,11 @@ Module modEventHandlers
     ''' takes the split parameters.
     ''' </summary>
     Public Function Navigate(ByVal sURL As String) As Object
+        ' command?param&param
+        If String.IsNullOrEmpty(sURL) Then Return Nothing
+        Dim i As Integer = sURL.IndexOf("?"c)
+        If i < 0 Then Return Navigate(sURL, New String() {""})
+        Return Navigate(sURL.Substring(0, i), sURL.Substring(i + 1).Split("&"c))
     End Function
 
     ''' <summary>
@@ -525,16 +530,83 @@ Module modEventHandlers
     Private Function OpenCommand(ByRef shouldReturn As Boolean) As Object
     End Function
 
+    ''' <summary>Backs up the open company, or the one Open Company opens.</summary>
     Private Sub BackupCommand()
+        If GetDatabase() = "" Then gCompany.Database = CompanyDatabaseName(DefaultMDBPath)
+        If GetDatabase() = "" Then
+            MessageBox.Show("There is no company to back up.", CCaptionTPlusPlus, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        ElseIf WindowFactory.ShowBackupWindow() Then
+            MessageBox.Show("The company " & GetDatabase() & " was backed up to " & gocustompreferences.AutoBackupLocation & ".", CCaptionTPlusPlus, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End If
     End Sub
 
+    ''' <summary>
+    ''' Restores a backup (SQLExpressHelper.Backup names it "database - date.bak") into its company
+    ''' database, which becomes the company Open Company opens.
+    ''' </summary>
     Private Sub RestoreCommand()
+        Using dlg As New OpenFileDialog With {.Title = "Restore Backup", .Filter = "Backup files (*.bak)|*.bak|All files (*.*)|*.*", .InitialDirectory = gocustompreferences.AutoBackupLocation}
+            If dlg.ShowDialog() <> DialogResult.OK Then Exit Sub
+            Dim name As String = System.Text.RegularExpressions.Regex.Replace(System.IO.Path.GetFileNameWithoutExtension(dlg.FileName), " - \d*$", "")
+            Using helper As New SQLExpressHelper
+                helper.Connect(New System.Data.SqlClient.SqlConnection(SqlClientConnectionString("master")))
+                helper.Restore(dlg.FileName, name)
+            End Using
+            DefaultMDBPath = name
+            MessageBox.Show("The company " & name & " was restored from " & dlg.FileName & ".", CCaptionTPlusPlus, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End Using
     End Sub
 
+    ''' <summary>Starts the import bridge (BELMEVEL.Bridge.exe beside the program).</summary>
     Private Sub ImportCommand()
+        Process.Start(New ProcessStartInfo(System.IO.Path.Combine(Application.StartupPath, "BELMEVEL.Bridge.exe")) With {.UseShellExecute = False})
     End Sub
 
+    ''' <summary>
+    ''' company?sample opens the sample company, made the first time by the setup assistant's own
+    ''' steps; company?attach attaches a database file to the server and company?detach detaches
+    ''' the company Open Company opens. A company attached or made becomes the one Open Company
+    ''' opens.
+    ''' </summary>
     Private Function CompanyCommand(ByVal sParams() As String, ByRef shouldReturn As Boolean) As Object
+        Select Case sParams(0).ToLowerInvariant()
+            Case "sample"
+                Const SampleDatabase As String = "Sample_Company"
+                Using cn As New System.Data.SqlClient.SqlConnection(SqlClientConnectionString("master")), cmd As New System.Data.SqlClient.SqlCommand("SELECT COUNT(*) FROM master..sysdatabases WHERE name = @name", cn)
+                    cmd.Parameters.AddWithValue("@name", SampleDatabase)
+                    cn.Open()
+                    If CInt(cmd.ExecuteScalar()) = 0 Then
+                        Using wizard As New UI.Wizard.SetupAssistant(New FeaturesType With {.Name = "Sample Company", .FinancialYearFrom = gFromDate, .FinancialYearTo = gToDate, .BooksBeginningFrom = gFromDate}, Nothing, Nothing, Nothing, Nothing)
+                            If Not wizard.CreateNewCompany() Then Return Nothing
+                            wizard.PostCreateTasks()
+                        End Using
+                    End If
+                End Using
+                DefaultMDBPath = SampleDatabase
+                Call New ScreenItem With {.Handler = "MDIMain", .Type = GetType(UI.MDIMain)}.CloseEx()
+            Case "attach"
+                Using dlg As New OpenFileDialog With {.Title = "Attach Database", .Filter = "Database files (*.mdf)|*.mdf|All files (*.*)|*.*"}
+                    If dlg.ShowDialog() <> DialogResult.OK Then Return Nothing
+                    ' A database's files are name_Data.mdf and name_Log.ldf: AttachDatabase takes name.mdf.
+                    Dim file As String = System.Text.RegularExpressions.Regex.Replace(dlg.FileName, "_Data\.mdf$", ".mdf", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+                    Dim name As String = System.IO.Path.GetFileNameWithoutExtension(file)
+                    Using helper As New SQLExpressHelper
+                        helper.AttachDatabase(name, file)
+                    End Using
+                    DefaultMDBPath = name
+                    MessageBox.Show("The company database " & name & " was attached.", CCaptionTPlusPlus, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                End Using
+            Case "detach"
+                Dim name As String = CompanyDatabaseName(DefaultMDBPath)
+                If name = "" OrElse MessageBox.Show("Detach the company database " & name & " from the server?", CCaptionTPlusPlus, MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then Return Nothing
+                Dim folder As String
+                Using helper As New SQLExpressHelper
+                    folder = helper.DetachDatabase(name)
+                End Using
+                DefaultMDBPath = ""
+                MessageBox.Show("The company database " & name & " was detached; its files stay in " & folder & ".", CCaptionTPlusPlus, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End Select
+        Return Nothing
     End Function
 
     Private Function ReportsCommand(ByVal sURL As String, ByRef shouldReturn As Boolean) As Object
@@ -544,6 +616,14 @@ Module modEventHandlers
     End Sub
 
     Private Function Navigate(ByVal sURL As String, ByVal sParams() As String) As Object
+        Dim shouldReturn As Boolean
+        Select Case sURL.ToLowerInvariant()
+            Case "backup" : BackupCommand()
+            Case "restore" : RestoreCommand()
+            Case "import" : ImportCommand()
+            Case "company" : Return CompanyCommand(sParams, shouldReturn)
+        End Select
+        Return Nothing
     End Function
 
 End Module

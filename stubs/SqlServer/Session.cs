@@ -58,8 +58,10 @@ namespace SqlServer
             "FROM main.sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type IN ('table','view') AND m.name NOT LIKE 'sqlite%' AND m.name <> '__procs'",
             "CREATE TEMP VIEW sys_columns AS SELECT c.COLUMN_NAME AS name, o.id AS object_id, c.ORDINAL_POSITION AS column_id FROM INFORMATION_SCHEMA_COLUMNS c JOIN sysobjects o ON o.name = c.TABLE_NAME",
             "CREATE TEMP VIEW syscolumns AS SELECT name, object_id AS id, column_id AS colid FROM sys_columns",
-            "CREATE TEMP TABLE sysdatabases (name TEXT COLLATE NOCASE, dbid INTEGER, filename TEXT)",
+            "CREATE TEMP TABLE sysdatabases (name TEXT COLLATE NOCASE, dbid INTEGER, filename TEXT, size INTEGER)",
             "CREATE TEMP VIEW sys_databases AS SELECT name, dbid AS database_id FROM sysdatabases",
+            // one data file per database; size in 8 KB pages, as SQL Server counts it
+            "CREATE TEMP VIEW sys_master_files AS SELECT dbid AS database_id, name, filename AS physical_name, size FROM sysdatabases",
         };
 
         // Fills sysdatabases from the data folder before a statement that reads it.
@@ -70,8 +72,9 @@ namespace SqlServer
             foreach (var f in Directory.GetFiles(Program.DataFolder, "*.db").OrderBy(x => x))
                 using (var c = conn.CreateCommand())
                 {
-                    c.CommandText = "INSERT INTO temp.sysdatabases VALUES (@n, @i, @f)";
+                    c.CommandText = "INSERT INTO temp.sysdatabases VALUES (@n, @i, @f, @s)";
                     c.Parameters.AddWithValue("@n", Path.GetFileNameWithoutExtension(f)); c.Parameters.AddWithValue("@i", id++); c.Parameters.AddWithValue("@f", f);
+                    c.Parameters.AddWithValue("@s", (new FileInfo(f).Length + 8191) / 8192);
                     c.ExecuteNonQuery();
                 }
         }
@@ -685,6 +688,7 @@ namespace SqlServer
         {
             int dot = name.LastIndexOf('.'); if (dot >= 0) name = name.Substring(dot + 1);
             name = name.Trim('[', ']');
+            if (name.Equals("sp_detach_db", StringComparison.OrdinalIgnoreCase)) { Detach(Functions.ToText(args[0].Value)); return 0L; }
             string def;
             using (var c = conn.CreateCommand())
             {
@@ -1053,6 +1057,17 @@ namespace SqlServer
                 c.ExecuteNonQuery();
             }
             attached.Add(database);
+        }
+
+        // sp_detach_db: the server forgets the database; its file stays in the data folder as <name>_Data.mdf,
+        // the name the program's attach (CREATE DATABASE ... FOR ATTACH) reads.
+        void Detach(string db)
+        {
+            if (db.Equals(Database, StringComparison.OrdinalIgnoreCase)) throw new TSqlError(3703, "Cannot detach the database '" + db + "' because it is currently in use.");
+            if (!File.Exists(PathOf(db))) throw new TSqlError(15010, "The database '" + db + "' does not exist. Supply a valid database name.");
+            if (attached.Contains(db)) { Exec("DETACH DATABASE \"" + db.ToLowerInvariant() + "\""); attached.Remove(db); }
+            string file = PathOf(db), target = Path.Combine(Path.GetDirectoryName(file), Path.GetFileNameWithoutExtension(file) + "_Data.mdf");
+            File.Delete(target); File.Move(file, target); File.Delete(file + "-wal"); File.Delete(file + "-shm");
         }
 
         public object SysVar(string name)

@@ -73,7 +73,7 @@ namespace SqlServer
                 if (k.IsName && (k.Text.Equals("sys", StringComparison.OrdinalIgnoreCase) || k.Text.Equals("INFORMATION_SCHEMA", StringComparison.OrdinalIgnoreCase)) && next != null && next.IsOp(".") && i + 2 < t.Count && t[i + 2].IsName)
                 {
                     string view = k.Text + "_" + t[i + 2].Text;
-                    if (view.Equals("sys_databases", StringComparison.OrdinalIgnoreCase)) ctx.RefreshDatabases();
+                    if (view.Equals("sys_databases", StringComparison.OrdinalIgnoreCase) || view.Equals("sys_master_files", StringComparison.OrdinalIgnoreCase)) ctx.RefreshDatabases();
                     o.Add(new Tok(TokKind.Quoted, view)); i += 2; continue;
                 }
                 if (k.IsName && k.Text.Equals("sysdatabases", StringComparison.OrdinalIgnoreCase)) ctx.RefreshDatabases();

@@ -34,7 +34,9 @@ Public Class DlgLogin
         If VerifyUserCredentials() = True AndAlso IsUsedAlreadyLogedIn() = False Then
             Me.DialogResult = DialogResult.OK
         Else
-            Me.DialogResult = DialogResult.Cancel
+            'The message asks the user to try again: the dialog stays open
+            Me.DialogResult = DialogResult.None
+            Me.txtPassword.Focus()
         End If
     End Sub
 

@@ -46,7 +46,7 @@ Friend Class DlgBackup
         ShowDiskSpaceRequired(sDataPath)
 
         sBackupLocation = gocustompreferences.AutoBackupLocation
-        If Not VB.Left(sBackupLocation, 1) = DriveLetter Then
+        If DriveLetter <> "" AndAlso Not VB.Left(sBackupLocation, Len(DriveLetter)) = DriveLetter Then
             ' Drops the first three characters for the title, so D:\Backups becomes Backups.
             sBackupLocation = Mid$(sBackupLocation, 4)
             DriveLetter = sDataPath
@@ -163,7 +163,9 @@ Friend Class DlgBackup
             Dim oFileInfo As New FileInfo(gsCompanyFile)
             FileCompanySize = Math.Round(oFileInfo.Length * BELMEVEL.FileCompressionRatio)
         Else
-            FileCompanySize = 0
+            ' The company is a database on the server: the server gives its size (8 KB pages).
+            Dim pages As Object = cDBMisc.ExecuteQueryReturnField("SELECT SUM(f.size) FROM sys.master_files f JOIN sys.databases d ON d.database_id = f.database_id WHERE d.name = @p0", GetDatabase())
+            FileCompanySize = If(pages Is Nothing OrElse IsDBNull(pages), 0, Math.Round(CLng(pages) * 8192 * BELMEVEL.FileCompressionRatio))
         End If
 
         If File.Exists(FileCommon) Then

@@ -281,6 +281,8 @@ Partial Public Class MDIMain
                     e.Cancel = True
                 Else
                     e.Cancel = Not BELMEVELMessageBox.Show(cregisteruserSave, CCaptionConfirm, jkmessageboxbuttons.YesNo, jkMessageBoxIcon.Question)
+                    'The company closes only once the user has said Yes
+                    If Not e.Cancel AndAlso Me Is DefInstance Then BackupData(e)
                 End If
             End If
         Catch ex As Exception
@@ -445,9 +447,7 @@ Partial Public Class MDIMain
     End Sub
     Private Sub MDIMain_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
-        If Me Is DefInstance Then
-            BackupData(e)
-        Else
+        If Me IsNot DefInstance Then
             Dim r As Boolean = BELMEVELMessageBox.Show(CWarnConfirmExit, CCaptionWarning, jkmessageboxbuttons.YesNo, jkMessageBoxIcon.Question)
             e.Cancel = r = False
         End If

@@ -114,7 +114,7 @@ Friend Class frmPickATask
     ''' <summary>
     ''' Uses the lnkSampleData keys, not the control's own name.
     ''' </summary>
-    Private Sub llbPracticeUsing_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub llbPracticeUsing_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llbPracticeUsing.LinkClicked
         Try
             Dim Cmd As String = QueryStringValue("lnkSampleData")
             Dim Enabled As String = QueryStringValue("lnkSampleData_enabled")

@@ -395,7 +395,7 @@ Friend Class SetupAssistant
         Return True
     End Function
 
-    Private Function CreateNewCompany() As Boolean
+    Friend Function CreateNewCompany() As Boolean
         ' Creates the company database, then stores what the pages collected: the company details
         ' and features (one row), the fiscal periods (one period over the financial year when
         ' the periods page kept none), the TCS, service tax and FBT details, and the owner
@@ -442,7 +442,7 @@ Friend Class SetupAssistant
 #End Region
 
 #Region "Do Some kind Of Easy initilaization For Easy Access"
-    Private Sub PostCreateTasks()
+    Friend Sub PostCreateTasks()
         ' The new company starts with no security help users, its summary currency set and its
         ' voucher numbering table filled, and it is the company opened next.
         DeleteSecurityUsersFromUserTable()

@@ -1,0 +1,120 @@
+Imports System.IO
+Imports System.Reflection
+Imports BELMEVEL
+Imports BELMEVEL.UI
+
+''' <summary>P1 the start screen's links and the main window's exit, as the program's start joins them.</summary>
+<Collection("Company")>
+Public Class ShellTests
+    Private ReadOnly db As CompanyDatabaseFixture
+
+    Public Sub New(ByVal fixture As CompanyDatabaseFixture)
+        db = fixture
+    End Sub
+
+    ''' <summary>Runs action, answering each modal dialog it opens with answer; returns the dialogs' titles.</summary>
+    Private Shared Function Answering(ByVal answer As Action(Of Form), ByVal action As Action) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
+                               If f Is Nothing Then Return
+                               seen.Add(f.Text)
+                               answer(f)
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Dispose()
+        End Try
+        Return seen
+    End Function
+
+    Private Shared Sub ClickLink(ByVal name As String)
+        Dim t As Type = GetType(MDIMain).Assembly.GetType("BELMEVEL.UI.frmPickATask")
+        Using pick As Form = CType(Activator.CreateInstance(t, True), Form)
+            pick.Show()
+            StartUpWizard.CurrentScreen = pick
+            StartUpWizard.NextScreen = Nothing
+            Dim link As LinkLabel = CType(pick.Controls.Find(name, True).First(), LinkLabel)
+            GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(link, New Object() {New LinkLabelLinkClickedEventArgs(Nothing)})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnsweringNoToTheExitQuestionKeepsTheCompanyOpen()
+        Dim companies As New BELMEVEL.CompanyCollection
+        companies.OpenCompany("HomeCo", True)
+        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            main.Show()
+            Application.DoEvents()
+            Answering(Sub(f) f.DialogResult = DialogResult.No, Sub() main.Close())
+
+            Assert.False(main.IsDisposed)
+            Assert.NotNull(companies.Company)
+        Finally
+            main.Hide()
+            main.Dispose()
+            Singleton.BELMEVELInstance = Nothing
+            companies.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub BackupOnTheStartScreenBacksUpTheCompanyOpenCompanyOpens()
+        gocustompreferences.AutoBackupLocation = Path.Combine(db.DataFolder, "start-backups")
+        DefaultMDBPath = "HomeCo"
+        gCompany.Database = ""
+        Dim dialog As Form = Nothing
+        Dim title As String = Nothing, size As String = Nothing
+        Answering(Sub(f)
+                      If f.GetType().Name = "DlgBackup" Then
+                          title = f.Text
+                          size = f.Controls.Find("lblBytes", True).First().Text
+                          CType(ScreenDriving.Field(f, "ButtonBackup"), Control).GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ScreenDriving.Field(f, "ButtonBackup"), New Object() {EventArgs.Empty})
+                      Else
+                          f.Close()
+                      End If
+                  End Sub, Sub() ClickLink("lnkBackup"))
+
+        Assert.Equal("Backup to " & gocustompreferences.AutoBackupLocation, title)
+        Assert.NotEqual("0 bytes", size)
+        Assert.NotEmpty(Directory.GetFiles(gocustompreferences.AutoBackupLocation, "HomeCo - *.bak"))
+        gCompany.Database = "HomeCo"
+    End Sub
+
+    <Fact>
+    Public Sub DetachOnTheStartScreenLeavesTheDatabaseFileForAttach()
+        db.CreateCompanyDatabase("DetachCo")
+        DefaultMDBPath = "DetachCo"
+        Dim seen As List(Of String) = Answering(Sub(f) f.DialogResult = If(f.Controls.OfType(Of Button)().Any(Function(b) b.Text.Contains("Yes")), DialogResult.Yes, DialogResult.OK),
+                                                Sub() ClickLink("lnkDetachDatabase"))
+
+        Assert.Equal(2, seen.Count)
+        Assert.False(File.Exists(Path.Combine(db.DataFolder, "DetachCo.db")))
+        Assert.True(File.Exists(Path.Combine(db.DataFolder, "DetachCo_Data.mdf")))
+        Assert.Equal("", DefaultMDBPath)
+
+        Using helper As New SQLExpressHelper
+            helper.AttachDatabase("DetachCo", Path.Combine(db.DataFolder, "DetachCo.mdf"))
+        End Using
+        Assert.True(File.Exists(Path.Combine(db.DataFolder, "DetachCo.db")))
+    End Sub
+
+    <Fact>
+    Public Sub UseASampleDBMakesTheSampleCompanyAndOpensIt()
+        Try
+            ClickLink("llbPracticeUsing")
+
+            Assert.Equal(GetType(MDIMain), StartUpWizard.NextScreen.Type)
+            Assert.Equal("Sample_Company", DefaultMDBPath)
+            Assert.Equal("Sample Company", db.Query("Sample_Company", "SELECT Name FROM CompanyFeatures").Rows(0)("Name"))
+            Assert.Equal(1, db.Query("Sample_Company", "SELECT UserID FROM Users").Rows.Count)
+        Finally
+            gCompany.Database = "HomeCo"
+        End Try
+    End Sub
+End Class
