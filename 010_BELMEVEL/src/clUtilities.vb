@@ -242,8 +242,14 @@ Friend Class WindowFactory
     Friend Shared Sub ShowPickATask()
     End Sub
 
+    ''' <summary>Opens the security profiles of the open company when the user may display them.</summary>
     Friend Shared Function ShowSecutiryProfiles() As Boolean
-        Return CanOpen(WID.Others.SecurityProfiles)
+        If Not CanOpen(WID.Others.SecurityProfiles) Then Return False
+        Dim company As CompanyAccount = TryCast(If(BELMEVELInstance Is Nothing, Nothing, BELMEVELInstance.Company), CompanyAccount)
+        If company Is Nothing Then Return False
+        Dim f As New UI.frmSecurityProfiles(company) With {.MdiParent = UI.MDIMain.DefInstance}
+        f.Show()
+        Return True
     End Function
 
     ''' <summary>
@@ -287,12 +293,15 @@ Friend Class WindowFactory
         CanOpen(WID.Others.Configuration)
     End Sub
 
-    ''' <summary>Tells the user that their rights do not let them use the option.</summary>
-    Friend Shared Sub AccessDenied()
+    ''' <summary>
+    ''' Tells the user that their rights do not let them use the option; True when an
+    ''' administrator's password then gives the permission (Request Rights).
+    ''' </summary>
+    Friend Shared Function AccessDenied() As Boolean
         Using dlg As New UI.DlgAccessDenied
-            dlg.ShowDialog()
+            Return dlg.ShowDialog() = DialogResult.OK
         End Using
-    End Sub
+    End Function
 
     ''' <summary>
     ''' True when the open company's security lets the user display the window with that ID;
@@ -301,8 +310,7 @@ Friend Class WindowFactory
     Private Shared Function CanOpen(ByVal windowID As String) As Boolean
         Dim company As ICompanyAccount = If(BELMEVELInstance Is Nothing, Nothing, BELMEVELInstance.Company)
         If company Is Nothing OrElse company.GetSecurity(windowID).AllowDisplay Then Return True
-        AccessDenied()
-        Return False
+        Return AccessDenied()
     End Function
 
 End Class

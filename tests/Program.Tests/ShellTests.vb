@@ -104,6 +104,63 @@ Public Class ShellTests
         Assert.True(File.Exists(Path.Combine(db.DataFolder, "DetachCo.db")))
     End Sub
 
+    Private Shared Sub Click(ByVal c As Object)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
+    End Sub
+
+    Private Shared Function MenuEntry(ByVal main As Form, ByVal ParamArray path() As String) As ToolStripMenuItem
+        Dim items As ToolStripItemCollection = main.Controls.OfType(Of DevExpress.XtraBars.BarDockControl)().SelectMany(Function(d) d.Controls.OfType(Of MenuStrip)()).First().Items
+        Dim entry As ToolStripMenuItem = Nothing
+        For Each text As String In path
+            entry = items.OfType(Of ToolStripMenuItem)().First(Function(i) i.Text = text)
+            items = entry.DropDownItems
+        Next
+        Return entry
+    End Function
+
+    <Fact>
+    Public Sub ToolsSecuritySetsAWindowsLevelAndAnAdministratorsPasswordGivesThePermission()
+        db.Execute("HomeCo", "DELETE FROM gemSecurity")
+        db.ExecuteWith("HomeCo", "INSERT INTO Users (UserID, Username, Password, FullName, Admin) VALUES (9, @u, @p, 'Boss', 1)", cPublic.Encrypt("boss"), cPublic.Encrypt("boss-pw"))
+        Dim companies As New BELMEVEL.CompanyCollection
+        companies.OpenCompany("HomeCo", True)
+        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            main.Show()
+            Application.DoEvents()
+            MenuEntry(main, "&Tools", "S&ecurity").PerformClick()
+            Dim profiles As Form = main.MdiChildren.Single(Function(f) f.GetType().Name = "frmSecurityProfiles")
+            Dim grd As DataGridView = profiles.Controls.OfType(Of DataGridView)().Single()
+            Dim features As DataRowView = grd.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CType(r.DataBoundItem, DataRowView)).Single(Function(v) CStr(v("WindowText")) = "Others: Features")
+            features("SecurityLevel") = 0
+            features.EndEdit()
+            Click(ScreenDriving.Field(profiles, "btnSave"))
+            Assert.Equal(0, CInt(db.Query("HomeCo", "SELECT SecurityLevel FROM gemSecurity WHERE WindowID = '" & WID.Others.Features & "'").Rows(0)(0)))
+
+            Dim factory As Type = GetType(MDIMain).Assembly.GetType("BELMEVEL.WindowFactory")
+            Dim canOpen As Func(Of Object) = Function() factory.GetMethod("CanOpen", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, New Object() {WID.Others.Features})
+            Dim granted As Object = Nothing
+            Dim seen As List(Of String) = Answering(Sub(f)
+                                                        Select Case f.GetType().Name
+                                                            Case "DlgAccessDenied" : f.BeginInvoke(New MethodInvoker(Sub() Click(ScreenDriving.Field(f, "ButtonRequest"))))
+                                                            Case "DlgPermissionRequest"
+                                                                CType(ScreenDriving.Field(f, "TextBox1"), Control).Text = "boss-pw"
+                                                                f.BeginInvoke(New MethodInvoker(Sub() Click(ScreenDriving.Field(f, "Button1"))))
+                                                            Case Else : f.Close()
+                                                        End Select
+                                                    End Sub, Sub() granted = canOpen())
+            Assert.True(CBool(granted), String.Join("|", seen))
+            Assert.Contains("Permission", seen)
+        Finally
+            main.Hide()
+            main.Dispose()
+            Singleton.BELMEVELInstance = Nothing
+            companies.Dispose()
+            db.Execute("HomeCo", "DELETE FROM gemSecurity", "DELETE FROM Users WHERE UserID = 9")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub UseASampleDBMakesTheSampleCompanyAndOpensIt()
         Try
