@@ -246,7 +246,7 @@ Me.Bar1.DockRow = 0
 Me.Bar1.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
 Me.Bar1.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.bsiExport), New DevExpress.XtraBars.LinkPersistInfo(Me.BarSubItemImport), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiClose)})
 Me.Bar1.Text = "Tools"
-Me.Bar1.Visible = False
+Me.Bar1.Visible = True
 '
 'bsiExport
 '
@@ -466,6 +466,18 @@ Me.LabelControl2.TabIndex = 4
 '
 'SchedulerStorage2
 '
+Me.SchedulerStorage2.Appointments.DataSource = Me.SchedulingBindingSource
+Me.SchedulerStorage2.Appointments.Mappings.AllDay = "AllDay"
+Me.SchedulerStorage2.Appointments.Mappings.Description = "Description"
+Me.SchedulerStorage2.Appointments.Mappings.End = "EndTime"
+Me.SchedulerStorage2.Appointments.Mappings.Label = "Label"
+Me.SchedulerStorage2.Appointments.Mappings.Location = "Location"
+Me.SchedulerStorage2.Appointments.Mappings.RecurrenceInfo = "RecurrenceInfo"
+Me.SchedulerStorage2.Appointments.Mappings.ReminderInfo = "ReminderInfo"
+Me.SchedulerStorage2.Appointments.Mappings.Start = "StartTime"
+Me.SchedulerStorage2.Appointments.Mappings.Status = "Status"
+Me.SchedulerStorage2.Appointments.Mappings.Subject = "Subject"
+Me.SchedulerStorage2.Appointments.Mappings.Type = "EventType"
 '
 'SaveFileDialog1
 '

@@ -12,6 +12,11 @@ Public Class frmCalendar
     Private Sub frmCalendar_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.ButtonDay.Enabled = False
 
+        ' The company's appointments (Scheduling), which SchedulerStorage2 shows.
+        Me.SchedulingTableAdapter.Connection = New System.Data.SqlClient.SqlConnection(SqlClientConnectionString(GetDatabase()))
+        Me.SchedulingTableAdapter.Fill(Me.SchedulingDataSet.Scheduling)
+        SchedulerControl1.GoToToday()
+
         ' One handler serves all three events. Any insert, change or delete in SchedulerStorage2,
         ' the storage SchedulerControl1 shows, refills SchedulingDataSet.
         AddHandler SchedulerStorage2.AppointmentsInserted, AddressOf OnApptChangedInsertedDeleted
@@ -24,6 +29,8 @@ Public Class frmCalendar
     End Sub
 
     Private Sub OnApptChangedInsertedDeleted(ByVal sender As Object, ByVal e As PersistentObjectsEventArgs)
+        ' The storage wrote the appointment to its row: the row goes to the database first.
+        Me.SchedulingTableAdapter.Update(Me.SchedulingDataSet.Scheduling)
         ' ClearBeforeFill is True, so this replaces the table's rows rather than appending
         ' duplicates.
         Me.SchedulingTableAdapter.Fill(Me.SchedulingDataSet.Scheduling)

@@ -20,5 +20,13 @@ Namespace SchedulingDataSetTableAdapters
                 Return da.Fill(table)
             End Using
         End Function
+
+        ''' <summary>Writes the table's added, changed and deleted rows to the Scheduling table.</summary>
+        Public Function Update(ByVal table As SchedulingDataSet.SchedulingDataTable) As Integer
+            If Connection Is Nothing Then Return 0
+            Using da As New SqlDataAdapter("SELECT * FROM Scheduling", Connection), builder As New SqlCommandBuilder(da)
+                Return da.Update(table)
+            End Using
+        End Function
     End Class
 End Namespace

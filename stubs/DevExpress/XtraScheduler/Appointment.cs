@@ -17,5 +17,7 @@ namespace DevExpress.XtraScheduler
         public bool AllDay { get; set; }
         public string ReminderInfo { get; set; }
         public CustomFieldCollection CustomFields { get; } = new CustomFieldCollection();
+        /// <summary>The data source row the appointment shows (storage bound to a DataSource).</summary>
+        internal object Row { get; set; }
     }
 }

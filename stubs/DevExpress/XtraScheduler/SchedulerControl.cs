@@ -1,6 +1,8 @@
 // Stand-in for DevExpress.XtraScheduler.SchedulerControl (DevExpress.XtraScheduler): shows the
 // storage's appointments of the active view's period (day, work week, week, month or
-// timeline) from Start, as a list.
+// timeline) from Start, as a list. A double click on the list's empty part (or New Appointment on
+// its menu) creates an appointment in the appointment form, on a row edits it; Delete removes
+// the selected ones.
 using System;
 using System.Windows.Forms;
 using DevExpress.Utils;
@@ -24,6 +26,40 @@ namespace DevExpress.XtraScheduler
             ActiveView = new SchedulerViewBase(this);
             Views = new SchedulerViewRepository(this);
             for (int i = 0; i < 16; i++) SmallImages.Images.Add(new System.Drawing.Bitmap(16, 16));
+            ContextMenuStrip = new ContextMenuStrip();
+            ContextMenuStrip.Items.Add("New Appointment", null, (s, e) => EditAppointment(null));
+            ContextMenuStrip.Items.Add("Delete", null, (s, e) => DeleteSelected());
+        }
+
+        protected override void OnMouseDoubleClick(MouseEventArgs e)
+        {
+            base.OnMouseDoubleClick(e);
+            ListViewItem hit = GetItemAt(e.X, e.Y);
+            EditAppointment(hit == null ? null : (Appointment)hit.Tag);
+        }
+
+        protected override void OnKeyDown(KeyEventArgs e)
+        {
+            base.OnKeyDown(e);
+            if (e.KeyCode == Keys.Delete) DeleteSelected();
+        }
+
+        /// <summary>Opens the appointment form on apt, or on a new appointment at the first day shown.</summary>
+        public void EditAppointment(Appointment apt)
+        {
+            if (storage == null) return;
+            bool isNew = apt == null;
+            if (isNew) apt = new Appointment(start.AddHours(9), start.AddHours(10), "");
+            using (var form = new AppointmentForm(apt))
+            {
+                if (form.ShowDialog(FindForm()) != DialogResult.OK) return;
+            }
+            if (isNew) storage.Appointments.Add(apt); else storage.RaiseChanged(apt);
+        }
+
+        private void DeleteSelected()
+        {
+            foreach (Appointment a in SelectedAppointments) storage?.Appointments.Remove(a);
         }
 
         public SchedulerViewRepository Views { get; private set; }
@@ -69,16 +105,16 @@ namespace DevExpress.XtraScheduler
             get { return storage; }
             set
             {
-                if (storage != null) { storage.AppointmentsInserted -= Refill; storage.AppointmentsChanged -= Refill; storage.AppointmentsDeleted -= Refill; }
+                if (storage != null) { storage.AppointmentsInserted -= Refill; storage.AppointmentsChanged -= Refill; storage.AppointmentsDeleted -= Refill; storage.Reloaded -= Refill; }
                 storage = value;
-                if (storage != null) { storage.AppointmentsInserted += Refill; storage.AppointmentsChanged += Refill; storage.AppointmentsDeleted += Refill; }
+                if (storage != null) { storage.AppointmentsInserted += Refill; storage.AppointmentsChanged += Refill; storage.AppointmentsDeleted += Refill; storage.Reloaded += Refill; }
                 Fill();
             }
         }
 
         public void GoToToday() { Start = DateTime.Today; }
 
-        private void Refill(object sender, PersistentObjectsEventArgs e) { Fill(); }
+        private void Refill(object sender, EventArgs e) { Fill(); }
 
         private void Fill()
         {

@@ -26,9 +26,12 @@ namespace DevExpress.XtraScheduler
 
         internal void RaiseInserted(Appointment a) { AppointmentsInserted?.Invoke(this, new PersistentObjectsEventArgs(new[] { a })); }
         internal void RaiseDeleted(Appointment a) { AppointmentsDeleted?.Invoke(this, new PersistentObjectsEventArgs(new[] { a })); }
+        /// <summary>The appointments were read again from the data source.</summary>
+        internal event EventHandler Reloaded;
+        internal void RaiseReloaded() { Reloaded?.Invoke(this, EventArgs.Empty); }
 
-        /// <summary>Tells the storage that an appointment's fields were edited.</summary>
-        public void RaiseChanged(Appointment a) { AppointmentsChanged?.Invoke(this, new PersistentObjectsEventArgs(new[] { a })); }
+        /// <summary>Tells the storage that an appointment's fields were edited (written to its row).</summary>
+        public void RaiseChanged(Appointment a) { Appointments.WriteRow(a); AppointmentsChanged?.Invoke(this, new PersistentObjectsEventArgs(new[] { a })); }
 
         public string ExportToString(AppointmentFormat format)
         {
