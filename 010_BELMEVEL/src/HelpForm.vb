@@ -1,12 +1,13 @@
 ''' <summary>
 ''' The help window shown beside the screens: a topic in a browser, with the table of contents
-''' beside it when ShowTOC is set.
+''' beside it when ShowTOC is set. The topics are the pages in the Help folder beside the
+''' program, listed by their titles.
 ''' </summary>
 Public Class HelpForm
     Inherits Form
 
-    Private ReadOnly tvTOC As New TreeView With {.Dock = DockStyle.Left, .Width = 180, .Visible = False}
-    Private ReadOnly wbTopic As New WebBrowser With {.Dock = DockStyle.Fill}
+    Private ReadOnly tvTOC As New TreeView With {.Dock = DockStyle.Left, .Width = 180, .Visible = False, .HideSelection = False}
+    Private ReadOnly wbTopic As New DORLEVIA.WebBrowserWrapper With {.Dock = DockStyle.Fill}
 
     ''' <summary>True when the help has a table of contents to show.</summary>
     Public ShowTOC As Boolean
@@ -15,10 +16,27 @@ Public Class HelpForm
         Text = caption
         Controls.Add(wbTopic)
         Controls.Add(tvTOC)
+        Dim folder As String = System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Help")
+        If System.IO.Directory.Exists(folder) Then
+            For Each file As String In System.IO.Directory.GetFiles(folder, "*.htm").OrderBy(Function(f) f)
+                Dim title As System.Text.RegularExpressions.Match = System.Text.RegularExpressions.Regex.Match(System.IO.File.ReadAllText(file), "<title>(.*?)</title>", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+                tvTOC.Nodes.Add(New TreeNode(If(title.Success, title.Groups(1).Value, System.IO.Path.GetFileNameWithoutExtension(file))) With {.Tag = file})
+            Next
+        End If
+        AddHandler tvTOC.AfterSelect, Sub(s, e) wbTopic.DocumentText = System.IO.File.ReadAllText(CStr(e.Node.Tag))
+        ShowTOC = tvTOC.Nodes.Count > 0
+        ShowTOCForm(ShowTOC)
+        ShowTopic(caption)
     End Sub
 
     ''' <summary>Shows or hides the table of contents.</summary>
     Public Sub ShowTOCForm(ByVal show As Boolean)
         tvTOC.Visible = show
+    End Sub
+
+    ''' <summary>Shows the topic of that title, else the first topic.</summary>
+    Public Sub ShowTopic(ByVal title As String)
+        If tvTOC.Nodes.Count = 0 Then Exit Sub
+        tvTOC.SelectedNode = If(tvTOC.Nodes.Cast(Of TreeNode)().FirstOrDefault(Function(n) String.Equals(n.Text, title, StringComparison.OrdinalIgnoreCase)), tvTOC.Nodes(0))
     End Sub
 End Class

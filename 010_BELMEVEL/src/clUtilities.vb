@@ -233,7 +233,9 @@ Friend Class WindowFactory
     ''' </summary>
     ''' <remarks></remarks>
     Friend Shared Sub ShowAboutBox()
-        MessageBox.Show(CCaptionTPlusPlus & vbCrLf & "Version " & Application.ProductVersion, "About " & CCaptionTPlusPlus, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Using about As New UI.ProductInfoForm
+            about.ShowDialog()
+        End Using
     End Sub
 
     Friend Shared Sub ShowTransferClosingBalancesWizard()

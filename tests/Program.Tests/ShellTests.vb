@@ -162,6 +162,31 @@ Public Class ShellTests
     End Sub
 
     <Fact>
+    Public Sub HelpAboutShowsTheProgramsVersionAndHelpContentsShowsTheTopics()
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            main.Show()
+            Application.DoEvents()
+            Dim version As String = Nothing
+            Answering(Sub(f)
+                          version = f.Controls.Find("lblVersion", True).First().Text
+                          f.Close()
+                      End Sub, Sub() MenuEntry(main, "&Help", "&About").PerformClick())
+            Assert.Equal("Version 1.0.0.0", version)
+
+            MenuEntry(main, "&Help", "&Getting Started").PerformClick()
+            Dim help As HelpForm = main.MdiChildren.OfType(Of HelpForm)().Single()
+            Dim toc As TreeView = help.Controls.OfType(Of TreeView)().Single()
+            Assert.True(toc.Visible)
+            Assert.Contains("Backup and Restore", toc.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
+            Assert.StartsWith("Getting Started", help.Controls.OfType(Of DORLEVIA.WebBrowserWrapper)().Single().Text)
+        Finally
+            main.Hide()
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub UseASampleDBMakesTheSampleCompanyAndOpensIt()
         Try
             ClickLink("llbPracticeUsing")

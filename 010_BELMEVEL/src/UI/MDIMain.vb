@@ -729,6 +729,7 @@ eh:
 
     Private Sub BELMEVELApplication_OnAboutForm(ByVal source As Object, ByVal e As System.EventArgs)
         If Application.OpenForms.Item(CForm_ProductInfoForm) Is Nothing Then
+            WindowFactory.ShowAboutBox()
         Else
             Application.OpenForms.Item(CForm_ProductInfoForm).Activate()
         End If
