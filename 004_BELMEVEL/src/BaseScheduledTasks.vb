@@ -14,9 +14,24 @@ Public Class ScheduledTasks : Implements IDisposable
         tmr.Interval = 60000 '1 minute
         AddHandler tmr.Tick, AddressOf OnTick
         Enabled = False
+        Reload()
+    End Sub
+
+    ''' <summary>Reads the company's tasks and their triggers.</summary>
+    Private Sub Reload()
         mTasks = New DSTasks
         Fill(mTasks.Tasks, "SELECT * FROM Tasks")
         Fill(mTasks.Triggers, "SELECT * FROM Triggers")
+    End Sub
+
+    ''' <summary>
+    ''' Writes a row to the company table of that name: its columns that hold a value, but the
+    ''' ID, which the table numbers itself.
+    ''' </summary>
+    Private Shared Sub Insert(ByVal row As DataRow, ByVal table As String)
+        Dim columns As List(Of DataColumn) = (From c As DataColumn In row.Table.Columns Where c.ColumnName <> "ID" AndAlso Not row.IsNull(c)).ToList()
+        cDBMisc.ExecSQLQuery("INSERT INTO " & table & " (" & String.Join(", ", columns.Select(Function(c) "[" & c.ColumnName & "]")) & ") VALUES (" & _
+                             String.Join(", ", columns.Select(Function(c, i) "@p" & i)) & ")", columns.Select(Function(c) row(c)).ToArray())
     End Sub
 
     ''' <summary>
@@ -34,12 +49,22 @@ Public Class ScheduledTasks : Implements IDisposable
     Private Sub Connect(ByVal connection As OleDbConnection)
     End Sub
 
+    ''' <summary>
+    ''' Stores a new task with its triggers (the work item's child rows); a task of that name
+    ''' already stored is a DuplicateTaskException.
+    ''' </summary>
     Public Function AddTask(ByVal WorkItem As DSTasks.TasksRow) As Boolean
-
+        If mTasks.Tasks.FindByTaskName(WorkItem.TaskName) IsNot Nothing Then Throw New DuplicateTaskException(WorkItem.TaskName)
+        Return Save(WorkItem)
     End Function
 
+    ''' <summary>Removes the task and its triggers from the company; False when there is none.</summary>
     Public Function DeleteTask(ByVal Name As String) As Boolean
-
+        If mTasks.Tasks.FindByTaskName(Name) Is Nothing Then Return False
+        cDBMisc.ExecSQLQuery("DELETE FROM Triggers WHERE TaskName = @p0", Name)
+        cDBMisc.ExecSQLQuery("DELETE FROM Tasks WHERE TaskName = @p0", Name)
+        Reload()
+        Return True
     End Function
 
 
@@ -59,8 +84,17 @@ Public Class ScheduledTasks : Implements IDisposable
         Return (From row As DSTasks.TasksRow In mTasks.Tasks Select row.TaskName).ToArray()
     End Function
 
+    ''' <summary>Stores the task and its triggers as they are now, in place of what was stored.</summary>
     Public Function Save(ByVal WorkItem As DSTasks.TasksRow) As Boolean
-
+        Dim triggers() As DataRow = WorkItem.GetChildRows("FK_Triggers_Tasks")
+        cDBMisc.ExecSQLQuery("DELETE FROM Triggers WHERE TaskName = @p0", WorkItem.TaskName)
+        cDBMisc.ExecSQLQuery("DELETE FROM Tasks WHERE TaskName = @p0", WorkItem.TaskName)
+        Insert(WorkItem, "Tasks")
+        For Each trigger As DataRow In triggers
+            Insert(trigger, "Triggers")
+        Next
+        Reload()
+        Return True
     End Function
 
     Public Sub Dispose() Implements System.IDisposable.Dispose

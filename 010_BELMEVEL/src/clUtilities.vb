@@ -274,12 +274,19 @@ Friend Class WindowFactory
             If dlg.ShowDialog() <> DialogResult.OK Then Return False
         End Using
         CloseWindows()
+        BackupCompany()
+        Return True
+    End Function
+
+    ''' <summary>Backs the company database up into the backup location and notes when.</summary>
+    Friend Shared Sub BackupCompany()
         Using helper As New SQLExpressHelper, cn As New System.Data.SqlClient.SqlConnection(SqlClientConnectionString(GetDatabase()))
             helper.Connect(cn)
             helper.Backup(GetDatabase(), gocustompreferences.AutoBackupLocation)
         End Using
-        Return True
-    End Function
+        Dim settings As New BackupSettings
+        settings.LastBackupDate = Now
+    End Sub
 
     Friend Shared Sub ShowTaskBasedHomePage()
     End Sub
@@ -337,16 +344,22 @@ Friend Class BackupSettings
 
     Public Sub New()
         MyBase.New(ConfigFile("BackupSettings"))
+        ConfigName = "BackupSettings"
+        AddDefault("BackupInterval", 1)
     End Sub
 
     Public Property LastBackupDate() As DateTime
         Get
+            Dim value As Object = sSetting("LastBackupDate")
+            Return If(value Is Nothing, DateTime.MinValue, DateTime.Parse(CStr(value), Globalization.CultureInfo.InvariantCulture))
         End Get
         Set(ByVal Value As DateTime)
+            sSetting("LastBackupDate") = Value.ToString("s")
         End Set
     End Property
 
     Public Function WasBackupTaken() As Boolean
+        Return LastBackupDate > DateTime.MinValue
     End Function
 
     Public Property BackupLocation() As String
@@ -372,15 +385,20 @@ Friend Class BackupSettings
 
     Public Property AutoBackup() As Boolean
         Get
+            Return String.Equals(CStr(sSetting("AutoBackup")), "True", StringComparison.OrdinalIgnoreCase)
         End Get
         Set(ByVal Value As Boolean)
+            sSetting("AutoBackup") = Value.ToString()
         End Set
     End Property
 
+    ''' <summary>The days between two automatic backups.</summary>
     Public Property BackupInterval() As Integer
         Get
+            Return CInt(sSetting("BackupInterval"))
         End Get
         Set(ByVal Value As Integer)
+            sSetting("BackupInterval") = Value
         End Set
     End Property
 

@@ -22,10 +22,40 @@ Public Class frmCalendar
         AddHandler SchedulerStorage2.AppointmentsInserted, AddressOf OnApptChangedInsertedDeleted
         AddHandler SchedulerStorage2.AppointmentsChanged, AddressOf OnApptChangedInsertedDeleted
         AddHandler SchedulerStorage2.AppointmentsDeleted, AddressOf OnApptChangedInsertedDeleted
+        AddHandler SchedulerStorage2.AppointmentsInserted, AddressOf AddReminders
 
         ' Brings the view buttons into line with the view the designer starts in, which is
         ' Timeline.
         Call SchedulerControl1_ActiveViewChanged(sender, New System.EventArgs)
+    End Sub
+
+    ''' <summary>
+    ''' Each new appointment becomes a reminder task (004 ScheduledTasks) that the main window
+    ''' shows when the appointment starts.
+    ''' </summary>
+    Private Sub AddReminders(ByVal sender As Object, ByVal e As PersistentObjectsEventArgs)
+        Using tasks As New ScheduledTasks
+            For Each apt As Appointment In e.Objects
+                Dim items As New DSTasks
+                Dim task As DSTasks.TasksRow = items.Tasks.NewTasksRow()
+                task.TaskName = apt.Subject & " (" & apt.Start.ToString("g") & ")"
+                task.Type = TaskType.TaskNormal
+                task.Comment = apt.Location
+                items.Tasks.AddTasksRow(task)
+                Dim trigger As DSTasks.TriggersRow = items.Triggers.NewTriggersRow()
+                trigger.ID = 0 ' the Triggers table numbers it
+                trigger.TaskName = task.TaskName
+                trigger.Type = TaskExec.AtTime
+                trigger.Enabled = True
+                trigger.StartTime = apt.Start
+                items.Triggers.AddTriggersRow(trigger)
+                Try
+                    tasks.AddTask(task)
+                Catch ex As DuplicateTaskException
+                    ' The same appointment again: its reminder is there already.
+                End Try
+            Next
+        End Using
     End Sub
 
     Private Sub OnApptChangedInsertedDeleted(ByVal sender As Object, ByVal e As PersistentObjectsEventArgs)

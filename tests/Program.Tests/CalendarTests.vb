@@ -54,4 +54,60 @@ Public Class CalendarTests
             main.Dispose()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub AnAppointmentsReminderIsShownOverTheMainWindowWhenItsTimeHasCome()
+        db.Execute("HomeCo", "DELETE FROM Scheduling", "DELETE FROM Triggers", "DELETE FROM Tasks")
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            main.GetType().GetMethod("LoadScheduledTasks", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, Nothing)
+            main.Show()
+            Dim calendar As Form = OpenCalendarFromTheHomePage(main)
+            Dim storage As DevExpress.XtraScheduler.SchedulerStorage = CType(ScreenDriving.Field(calendar, "SchedulerStorage2"), DevExpress.XtraScheduler.SchedulerStorage)
+            storage.Appointments.Add(New DevExpress.XtraScheduler.Appointment(Now.AddMinutes(-1), Now.AddMinutes(30), "Call the bank") With {.Location = "Head office"})
+            storage.Appointments.Add(New DevExpress.XtraScheduler.Appointment(Now.AddDays(1), Now.AddDays(1).AddHours(1), "Stock count"))
+            calendar.Close()
+
+            Dim shown As New List(Of String)
+            Dim t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
+                                       shown.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                                       f.Close()
+                                   Next
+                               End Sub
+            t.Start()
+            GetType(MDIMain).Assembly.GetType("BELMEVEL.BELMEVELLib_Tasks").GetMethod("CheckRunningTasks", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, Nothing)
+            Dim until As Date = Now.AddSeconds(3)
+            While shown.Count = 0 AndAlso Now < until
+                Application.DoEvents()
+            End While
+            t.Dispose()
+
+            Assert.Equal({"Call the bank (" & Now.AddMinutes(-1).ToString("g").Substring(0, 5)}, shown.Select(Function(s) s.Substring(0, 20)).ToArray())
+            Assert.Contains("Head office", shown(0))
+        Finally
+            main.Hide()
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheMainWindowBacksTheCompanyUpWhenTheAutomaticBackupIsDue()
+        gocustompreferences.AutoBackupLocation = IO.Path.Combine(db.DataFolder, "auto-backups")
+        Dim settings As Object = Activator.CreateInstance(GetType(MDIMain).Assembly.GetType("BELMEVEL.BackupSettings"), True)
+        settings.AutoBackup = True
+        settings.BackupInterval = 2
+        settings.LastBackupDate = Now.AddDays(-3)
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            main.GetType().GetMethod("tmrAutoBackup_Tick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, New Object() {Nothing, EventArgs.Empty})
+            Assert.Single(IO.Directory.GetFiles(gocustompreferences.AutoBackupLocation, "HomeCo - *.bak"))
+            settings = Activator.CreateInstance(settings.GetType(), True)
+            Assert.True(CDate(settings.LastBackupDate) > Now.AddMinutes(-1))
+        Finally
+            settings.AutoBackup = False
+            main.Dispose()
+        End Try
+    End Sub
 End Class

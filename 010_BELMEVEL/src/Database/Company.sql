@@ -1301,3 +1301,10 @@ CREATE VIEW tmpCancelledvch AS SELECT * FROM Vouchers WHERE IsCancelled = 1
 GO
 CREATE VIEW tmpVchType AS SELECT VoucherTypesID AS Type_ID, Name FROM VoucherTypes
 GO
+
+-- w10 (010 shell and 004 core): the scheduled tasks and their triggers (004 ScheduledTasks, DSTasks), the
+-- reminders the calendar's appointments make and the main window's timer runs.
+CREATE TABLE Tasks (TaskName nvarchar(255) NOT NULL PRIMARY KEY, ID int NULL, Type int NULL, Comment nvarchar(1000) NULL, AccountInformation nvarchar(255) NULL, ApplicationName nvarchar(255) NULL, Creator nvarchar(255) NULL, Flags nvarchar(255) NULL, IsSystem bit NULL, Parameters varbinary(max) NULL, Priority int NULL, TaskFlags int NULL, WorkingDirectory nvarchar(255) NULL)
+GO
+CREATE TABLE Triggers (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, TaskName nvarchar(255) NOT NULL, Type int NULL, Enabled bit NULL, StartTime datetime NULL, LastTimeShown datetime NULL, BeginDate datetime NULL, EndDate datetime NULL, [Count] int NULL, Days int NULL, DaysInterval int NULL, DaysOfTheWeek int NULL, Flags int NULL, Months int NULL, RandomSecondsInterval int NULL, SecondsDuration float NULL, SecondsInterval float NULL, WeeksInterval int NULL, WhichWeek int NULL)
+GO

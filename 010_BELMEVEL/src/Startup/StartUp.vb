@@ -46,6 +46,8 @@ Friend Module StartUp
 
             Dim main As UI.MDIMain = UI.MDIMain.DefInstance
             TPPUI.MDIForm = main
+            main.LoadScheduledTasks()
+            Events.NotifyLogon()
             Application.Run(main)
             Exit Do
         Loop

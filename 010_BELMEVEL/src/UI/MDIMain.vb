@@ -108,6 +108,8 @@ Partial Public Class MDIMain
     ''' Tasks added are Messages, Email, BackUp etc.
     ''' </remarks>
     Friend Sub LoadScheduledTasks()
+        AddHandler BELMEVEL.Events.ShowReminder, AddressOf HandleReminder
+        AddHandler BELMEVEL.Events.BackUp, AddressOf HandleBackUp
         With Me.tmr
             .Interval = 60000
             .Enabled = True
@@ -455,6 +457,11 @@ Partial Public Class MDIMain
 
     Private Sub BackupData(ByVal e As System.ComponentModel.CancelEventArgs)
         Try
+            If e Is Nothing Then
+                'Automatic backup: the company stays open
+                WindowFactory.BackupCompany()
+                Exit Sub
+            End If
             'Closing the Database
             Call BELMEVELLib_Tasks.FinalizingDb()
         Catch ex As Exception
@@ -529,12 +536,17 @@ Partial Public Class MDIMain
         Return False
     End Function
 
+    ''' <summary>A backup task's time has come (raised on the task thread): the company is backed up.</summary>
     Private Sub HandleBackUp(ByVal sender As BELMEVEL.Task)
+        BeginInvoke(New MethodInvoker(Sub() BackupData(Nothing)))
     End Sub
 
     Private Sub HandleEmails(ByVal sender As BELMEVEL.Task)
     End Sub
+    ''' <summary>A reminder's time has come (raised on the task thread): it is shown over the main window.</summary>
     Private Sub HandleReminder(ByVal sender As BELMEVEL.Task, ByVal Trigger As BELMEVEL.DSTasks.TriggersRow)
+        Dim text As String = sender.Row.TaskName & If(sender.Row.IsCommentNull, "", vbCrLf & sender.Row.Comment)
+        BeginInvoke(New MethodInvoker(Sub() MessageBox.Show(Me, text, "Reminder", MessageBoxButtons.OK, MessageBoxIcon.Information)))
     End Sub
 
     Private Sub HandleNotify(ByVal sender As BELMEVEL.Task, ByVal Trigger As BELMEVEL.DSTasks.TriggersRow)
@@ -836,8 +848,10 @@ eh:
 
     End Sub
 
+    ''' <summary>True when automatic backup is on and its interval (days) has passed since the last backup.</summary>
     Private Function HasToAutoBackup() As Boolean
-        HasToAutoBackup = False
+        Dim settings As New BackupSettings
+        HasToAutoBackup = settings.AutoBackup AndAlso Now >= settings.LastBackupDate.AddDays(settings.BackupInterval)
     End Function
 
     Private Sub BCIMaster_CheckedChanged(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
