@@ -12,7 +12,7 @@ Namespace Global.Transactions
         End Enum
 
         Public Function GetLedgerNature(ByVal LedgerID As Integer) As TransactionType
-            Dim value As Object = New BELMEVEL.DBMisc().ExecuteQueryReturnField("SELECT g.Nature FROM Ledger l INNER JOIN [Group] g ON g.ID = l.ParentID WHERE l.ID = @p0", LedgerID)
+            Dim value As Object = New BELMEVEL.DBMisc().ExecuteQueryReturnField("SELECT g.Nature FROM Ledger l INNER JOIN [Group] g ON g.GroupID = l.ParentID WHERE l.ID = @p0", LedgerID)
             If value Is Nothing OrElse IsDBNull(value) Then Return 0
             Return CType(CInt(value), TransactionType)
         End Function

@@ -28,16 +28,16 @@ Public NotInheritable Class clsMasters
     End Function
 
     ''' <summary>
-    ''' Saves a voucher type: a new row when id is not a stored key (the entity's ItemId then takes
-    ''' the new key), else the row of that key is altered. True when the row was written.
+    ''' Saves a voucher type with its kind (TypeOfVoucher): a new row when id is not a stored key (the
+    ''' entity's ItemId then takes the new key), else the row of that key is altered. True when the row was written.
     ''' </summary>
     Public Shared Function SaveVoucherType(ByVal entity As IVoucherType, ByVal id As Integer, ByVal ds As DataSet) As Boolean
         Dim db As New DBMisc
         Dim name As String = CType(entity, IBaseEntity).Name
         If id > 0 Then
-            If db.ExecSQLQuery("UPDATE VoucherType SET Name = @p0 WHERE VoucherType_Id = @p1", name, id) = 0 Then Return False
+            If db.ExecSQLQuery("UPDATE VoucherType SET Name = @p0, TypeOfVoucher = @p2 WHERE VoucherType_Id = @p1", name, id, entity.TypeOfVoucher) = 0 Then Return False
         Else
-            Dim newId As Object = db.ExecuteQueryReturnField("INSERT INTO VoucherType (Name) VALUES (@p0); SELECT SCOPE_IDENTITY()", name)
+            Dim newId As Object = db.ExecuteQueryReturnField("INSERT INTO VoucherType (Name, TypeOfVoucher) VALUES (@p0, @p1); SELECT SCOPE_IDENTITY()", name, entity.TypeOfVoucher)
             If newId Is Nothing OrElse IsDBNull(newId) Then Return False
             entity.ItemId = CInt(newId)
             id = CInt(newId)

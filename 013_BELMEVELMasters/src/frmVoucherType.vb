@@ -285,7 +285,12 @@ Public Class frmVoucherType
         cmbNoMethod.SelectedItem = "Automatic"
     End Sub
 
+    ''' <summary>Lists the primary voucher types (the kinds a voucher type is of) in the Type list.</summary>
     Private Sub FillStandardTypes()
+        cmbType.DataSource = New DBMisc().GetDataTableSQL("SELECT PkPrimaryID, Primary_VoucherType FROM tblPrimaryVoucherType ORDER BY PkPrimaryID")
+        cmbType.DisplayMember = "Primary_VoucherType"
+        cmbType.ValueMember = "PkPrimaryID"
+        cmbType.SelectedIndex = -1
     End Sub
 
     ''' <summary>

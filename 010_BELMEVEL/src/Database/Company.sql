@@ -1301,3 +1301,77 @@ CREATE VIEW tmpCancelledvch AS SELECT * FROM Vouchers WHERE IsCancelled = 1
 GO
 CREATE VIEW tmpVchType AS SELECT VoucherTypesID AS Type_ID, Name FROM VoucherTypes
 GO
+
+-- w11 (a new company's own data, issue 11 item 2): the primary account groups and their usual sub-groups, and
+-- the primary voucher types with their kinds.
+-- Account groups ([Group]): GroupID is the group's position index as the code numbers it (013 General1
+-- GroupPositionIndex, 019 Group.ePositonIndex: Capital Account 10 ... Sundry Debtors 200 ... Indirect Expenses
+-- 280); a primary group has ParentID 0 and PrimaryGroup 1, a sub-group the GroupID of its primary group and
+-- PrimaryGroup 0 (as 009 ImportBridge stores Tally groups); GroupName repeats Name (013 ImportFromExcel looks
+-- groups up by it); Nature is the group's eNature (019): 1 Assets, 2 Expenses, 3 Income, 4 Liabilities
+-- (012 TransactionGlobal.GetLedgerNature). The names are those the code looks for (001 SQL.Group,
+-- 013 LedgerService: "Bank Accounts", "Bank OD A/c", "Cash-in-hand", "Sundry Debtors", "Sundry Creditors",
+-- "Direct Expenses").
+ALTER TABLE [Group] ADD Nature int NULL
+GO
+SET IDENTITY_INSERT [Group] ON;
+INSERT INTO [Group] (GroupID, Name, GroupName, ParentID, PrimaryGroup, Nature, Active) VALUES
+ (10, 'Capital Account', 'Capital Account', 0, 1, 4, 1), (20, 'Loans (Liability)', 'Loans (Liability)', 0, 1, 4, 1),
+ (30, 'Current Liabilities', 'Current Liabilities', 0, 1, 4, 1), (40, 'Fixed Assets', 'Fixed Assets', 0, 1, 1, 1),
+ (50, 'Investments', 'Investments', 0, 1, 1, 1), (60, 'Current Assets', 'Current Assets', 0, 1, 1, 1),
+ (70, 'Branch / Divisions', 'Branch / Divisions', 0, 1, 4, 1), (80, 'Misc. Expenses (ASSET)', 'Misc. Expenses (ASSET)', 0, 1, 1, 1),
+ (90, 'Suspense A/c', 'Suspense A/c', 0, 1, 4, 1), (100, 'Reserves & Surplus', 'Reserves & Surplus', 10, 0, 4, 1),
+ (110, 'Bank OD A/c', 'Bank OD A/c', 20, 0, 4, 1), (120, 'Secured Loans', 'Secured Loans', 20, 0, 4, 1),
+ (130, 'Unsecured Loans', 'Unsecured Loans', 20, 0, 4, 1), (140, 'Duties & Taxes', 'Duties & Taxes', 30, 0, 4, 1),
+ (150, 'Provisions', 'Provisions', 30, 0, 4, 1), (160, 'Sundry Creditors', 'Sundry Creditors', 30, 0, 4, 1),
+ (170, 'Stock-in-hand', 'Stock-in-hand', 60, 0, 1, 1), (180, 'Deposits (Asset)', 'Deposits (Asset)', 60, 0, 1, 1),
+ (190, 'Loans & Advances (Asset)', 'Loans & Advances (Asset)', 60, 0, 1, 1), (200, 'Sundry Debtors', 'Sundry Debtors', 60, 0, 1, 1),
+ (210, 'Cash-in-hand', 'Cash-in-hand', 60, 0, 1, 1), (220, 'Bank Accounts', 'Bank Accounts', 60, 0, 1, 1),
+ (230, 'Sales Accounts', 'Sales Accounts', 0, 1, 3, 1), (240, 'Purchase Accounts', 'Purchase Accounts', 0, 1, 2, 1),
+ (250, 'Direct Incomes', 'Direct Incomes', 0, 1, 3, 1), (260, 'Direct Expenses', 'Direct Expenses', 0, 1, 2, 1),
+ (270, 'Indirect Incomes', 'Indirect Incomes', 0, 1, 3, 1), (280, 'Indirect Expenses', 'Indirect Expenses', 0, 1, 2, 1)
+SET IDENTITY_INSERT [Group] OFF
+GO
+-- Voucher type kinds: a kind is a primary voucher type numbered as 013 General1.VouchTypeMaster numbers it
+-- (1 Contra, 2 Credit Note, 3 Debit Note, 4 Delivery Note, 5 Indent, 6 Journal, 7 Memorandum, 8 Mfg Plan,
+-- 9 Payment, 10 Physical Stock, 11 Purchase, 12 Purchase Order, 13 Purchase Quotation, 14 Quotation, 15 Receipt,
+-- 16 Receipt Note, 17 Rejections In, 18 Rejections Out, 19 Reversing Journal, 20 Sales, 21 Sales Order,
+-- 22 Sales Plan, 23 Stock Journal, 24 TDS Journal, 25 TDS Payment, 26 Manufacturing Journal).
+-- tblPrimaryVoucherType: PkPrimaryID is the kind, Primary_VoucherType its name (004 VoucherType.Abbr's field
+-- name with spaces), fkStatutoryID 1 (the company's statutory unit; 013 frmScenario checks its lists against it).
+-- VoucherType (the gallery, 013 voucher type screen, Vouchers.VoucherTypesID of the voucher window): TypeOfVoucher
+-- is the type's kind (013 VoucherTypes.TypeOfVoucher/VoucherNature); one type per kind, the 9 first rows kept
+-- (Memo is the Memorandum kind), the other kinds as types 10-26.
+-- VoucherTypes (007 DRADERELQueries.VoucherTypeAbbr, SerialNoValidations, the Voucher and tmpVchType views,
+-- 009 ImportBridge): the same types under the same IDs, with the abbreviation 004 VoucherType.Abbr gives the kind.
+SET IDENTITY_INSERT tblPrimaryVoucherType ON;
+INSERT INTO tblPrimaryVoucherType (PkPrimaryID, Primary_VoucherType, fkStatutoryID) VALUES
+ (1, 'Contra', 1), (2, 'Credit Note', 1), (3, 'Debit Note', 1), (4, 'Delivery Note', 1), (5, 'Indent', 1), (6, 'Journal', 1),
+ (7, 'Memorandum', 1), (8, 'Mfg Plan', 1), (9, 'Payment', 1), (10, 'Physical Stock', 1), (11, 'Purchase', 1),
+ (12, 'Purchase Order', 1), (13, 'Purchase Quotation', 1), (14, 'Quotation', 1), (15, 'Receipt', 1), (16, 'Receipt Note', 1),
+ (17, 'Rejections In', 1), (18, 'Rejections Out', 1), (19, 'Reversing Journal', 1), (20, 'Sales', 1), (21, 'Sales Order', 1),
+ (22, 'Sales Plan', 1), (23, 'Stock Journal', 1), (24, 'TDS Journal', 1), (25, 'TDS Payment', 1), (26, 'Manufacturing Journal', 1)
+SET IDENTITY_INSERT tblPrimaryVoucherType OFF
+GO
+ALTER TABLE VoucherType ADD TypeOfVoucher int NULL
+GO
+UPDATE VoucherType SET TypeOfVoucher = CASE Name WHEN 'Payment' THEN 9 WHEN 'Receipt' THEN 15 WHEN 'Contra' THEN 1 WHEN 'Journal' THEN 6 WHEN 'Sales' THEN 20
+ WHEN 'Purchase' THEN 11 WHEN 'Credit Note' THEN 2 WHEN 'Debit Note' THEN 3 WHEN 'Memo' THEN 7 END
+SET IDENTITY_INSERT VoucherType ON;
+INSERT INTO VoucherType (VoucherType_Id, Name, TypeOfVoucher) VALUES
+ (10, 'Delivery Note', 4), (11, 'Indent', 5), (12, 'Mfg Plan', 8), (13, 'Physical Stock', 10), (14, 'Purchase Order', 12),
+ (15, 'Purchase Quotation', 13), (16, 'Quotation', 14), (17, 'Receipt Note', 16), (18, 'Rejections In', 17), (19, 'Rejections Out', 18),
+ (20, 'Reversing Journal', 19), (21, 'Sales Order', 21), (22, 'Sales Plan', 22), (23, 'Stock Journal', 23), (24, 'TDS Journal', 24),
+ (25, 'TDS Payment', 25), (26, 'Manufacturing Journal', 26)
+SET IDENTITY_INSERT VoucherType OFF
+GO
+SET IDENTITY_INSERT VoucherTypes ON;
+INSERT INTO VoucherTypes (VoucherTypesID, VoucherTypesAbbr, Name) VALUES
+ (1, 'Pymt', 'Payment'), (2, 'Rcpt', 'Receipt'), (3, 'Ctra', 'Contra'), (4, 'Jrnl', 'Journal'), (5, 'Sale', 'Sales'), (6, 'Purc', 'Purchase'),
+ (7, 'C/Note', 'Credit Note'), (8, 'D/Note', 'Debit Note'), (9, 'Memo', 'Memo'), (10, 'Dely Note', 'Delivery Note'), (11, 'Indent', 'Indent'),
+ (12, 'Mfg Plan', 'Mfg Plan'), (13, 'Phy Stk', 'Physical Stock'), (14, 'Purc Order', 'Purchase Order'), (15, 'Purc Quot', 'Purchase Quotation'),
+ (16, 'Quotation', 'Quotation'), (17, 'Rcpt Note', 'Receipt Note'), (18, 'Rej In', 'Rejections In'), (19, 'Rej Out', 'Rejections Out'),
+ (20, 'Rev Jrnl', 'Reversing Journal'), (21, 'Sales Order', 'Sales Order'), (22, 'Sales Plan', 'Sales Plan'), (23, 'Stk Jrnl', 'Stock Journal'),
+ (24, 'Jrnl', 'TDS Journal'), (25, 'Pymt', 'TDS Payment'), (26, 'Stk Jrnl', 'Manufacturing Journal')
+SET IDENTITY_INSERT VoucherTypes OFF
+GO
