@@ -3,11 +3,18 @@
 ''' closing of the company databases when the program ends.
 ''' </summary>
 Friend Module BELMEVELLib_Tasks
-    ''' <summary>Runs the scheduled tasks whose time has come.</summary>
+    ''' <summary>
+    ''' Runs the scheduled tasks whose time has come. It runs on a pool thread, where an error would
+    ''' end the program: an error (a company made before the task tables, say) goes to the log.
+    ''' </summary>
     Friend Sub CheckRunningTasks()
-        Using tasks As New ScheduledTasks
-            tasks.CheckRunningTasks()
-        End Using
+        Try
+            Using tasks As New ScheduledTasks
+                tasks.CheckRunningTasks()
+            End Using
+        Catch ex As Exception
+            UI.Resources.WriteLogEntry(UI.Resources.GetExceptionDetails(ex))
+        End Try
     End Sub
 
     ''' <summary>Closes the open companies' databases.</summary>

@@ -1108,9 +1108,30 @@ eh:
         OpenAURLInBrowser(MContactUsPage)
     End Sub
 
-    ''' <summary>Lists the installed report plug-ins.</summary>
+    ''' <summary>The menu of the installed report plug-ins.</summary>
+    Private ReadOnly mnuPluginReports As New ContextMenuStrip
+
+    ''' <summary>Lists the installed report plug-ins in a menu; the one chosen opens its report window.</summary>
     Private Sub mnuPlugins_Click(ByVal sender As Object, ByVal e As EventArgs)
-        MessageBox.Show("No report plug-ins are installed.", CCaptionTPlusPlus, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        If BELMEVELPlugins.CustomReports.Count = 0 Then
+            MessageBox.Show("No report plug-ins are installed.", CCaptionTPlusPlus, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+        mnuPluginReports.Items.Clear()
+        For Each cr As BELMEVELPlugins.CustomReport In BELMEVELPlugins.CustomReports
+            Dim plugin As BELMEVELPlugins.CustomReport = cr
+            mnuPluginReports.Items.Add(New ToolStripMenuItem(cr.Name, Nothing, Sub() ShowPluginReport(plugin)) With {.ToolTipText = cr.Description})
+        Next
+        mnuPluginReports.Show(Cursor.Position)
+    End Sub
+
+    ''' <summary>Opens the plug-in's report window in the main window once its options are set.</summary>
+    Private Sub ShowPluginReport(ByVal cr As BELMEVELPlugins.CustomReport)
+        Dim report As BELMEVEL.Reports.ICustomReport = BELMEVELPlugins.LoadReport(cr)
+        If Not report.SetOptionsBeforeDisplay() Then Exit Sub
+        Dim f As Form = report.GetReportWindow()
+        f.MdiParent = Me
+        f.Show()
     End Sub
 
     ''' <summary>Stops the main window's timers before it goes.</summary>
