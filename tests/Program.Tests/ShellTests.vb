@@ -187,6 +187,18 @@ Public Class ShellTests
     End Sub
 
     <Fact>
+    Public Sub TheHomePagesCommonTasksLieAboveTheBandAtTheBottomOfTheirBox()
+        Using home As Form = CType(Activator.CreateInstance(GetType(MDIMain).Assembly.GetType("BELMEVEL.UI.frmHomePage")), Form)
+            home.Show()
+            Dim tasks As Control = CType(ScreenDriving.Field(home, "xpCommonTasks"), Control)
+            tasks.Refresh()
+            Application.DoEvents()
+            Dim calendar As Object = CType(CObj(tasks).TaskItems, IEnumerable).Cast(Of Object)().Single(Function(i) CStr(i.Tag) = "Calendar")
+            Assert.True(CType(calendar.Bounds, Drawing.RectangleF).Bottom <= tasks.Height - 32, CStr(CType(calendar.Bounds, Drawing.RectangleF).Bottom) & " in a box " & tasks.Height & " high")
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub UseASampleDBMakesTheSampleCompanyAndOpensIt()
         Try
             ClickLink("llbPracticeUsing")

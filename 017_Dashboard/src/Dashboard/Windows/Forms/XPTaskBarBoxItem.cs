@@ -39,6 +39,24 @@ namespace Dashboard.Windows.Forms
 			InitializeComponent();
 			this.someItems = new ArrayList();
 			this.someItemCollection = CreateItemCollection();
+			this.someItemCollection.Changed += (sender, e) => FitItems();
+		}
+
+		/// <summary>
+		/// The height of an item's row: its image or its text, whichever is higher.
+		/// </summary>
+		private int RowHeight
+		{
+			get { return Math.Max(imageList != null ? imageList.ImageSize.Height : 0, Font.Height) + 4; }
+		}
+
+		/// <summary>
+		/// Makes the box as high as its rows, below the title and above the 32-pixel band of the
+		/// body's gradient at the bottom, so that no item lies in the band.
+		/// </summary>
+		private void FitItems()
+		{
+			if (ExpandedState) Height = taskPaneTitle1.Height + 4 + someItems.Count * RowHeight + 32;
 		}
 
 		protected override void Dispose( bool disposing )
@@ -315,7 +333,7 @@ namespace Dashboard.Windows.Forms
 		private void DrawItem(Graphics g, TaskItem item, System.Drawing.Brush textBrush)
 		{
 			Size imageSize = imageList != null ? imageList.ImageSize : Size.Empty;
-			int rowHeight = Math.Max(imageSize.Height, Font.Height) + 4;
+			int rowHeight = RowHeight;
 			int top = taskPaneTitle1.Height + 4 + this.someItemCollection.InnerArray.IndexOf(item) * rowHeight;
 			item.Bounds = new RectangleF(4, top, ClientRectangle.Width - 8, rowHeight);
 
