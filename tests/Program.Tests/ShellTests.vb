@@ -64,6 +64,28 @@ Public Class ShellTests
     End Sub
 
     <Fact>
+    Public Sub FileOpenClosesTheCompanyAndGoesBackToTheStartScreen()
+        Dim companies As New BELMEVEL.CompanyCollection
+        companies.OpenCompany("HomeCo", True)
+        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            main.Show()
+            Application.DoEvents()
+            Answering(Sub(f) f.DialogResult = DialogResult.Yes, Sub() MenuEntry(main, "&File", "&Open").PerformClick())
+
+            Assert.True(main.IsDisposed)
+            Assert.Empty(companies)
+            Assert.Equal("frmPickATask", StartUpWizard.NextScreen.Handler)
+        Finally
+            StartUpWizard.NextScreen = Nothing
+            main.Dispose()
+            Singleton.BELMEVELInstance = Nothing
+            companies.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub BackupOnTheStartScreenBacksUpTheCompanyOpenCompanyOpens()
         gocustompreferences.AutoBackupLocation = Path.Combine(db.DataFolder, "start-backups")
         DefaultMDBPath = "HomeCo"

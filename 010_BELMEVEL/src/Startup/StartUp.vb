@@ -23,14 +23,19 @@ Friend Module StartUp
         Splasher.Close()
 
         Do
+            ' File > New and File > Open of the main window choose the next screen themselves.
+            If StartUpWizard.NextScreen Is Nothing OrElse StartUpWizard.NextScreen.Type Is GetType(UI.frmPickATask) Then
+                StartUpWizard.NextScreen = Nothing
+                Using pick As New UI.frmPickATask
+                    StartUpWizard.CurrentScreen = pick
+                    pick.ShowDialog()
+                End Using
+            End If
+            Dim nextScreen As ScreenItem = StartUpWizard.NextScreen
             StartUpWizard.NextScreen = Nothing
-            Using pick As New UI.frmPickATask
-                StartUpWizard.CurrentScreen = pick
-                pick.ShowDialog()
-            End Using
-            If StartUpWizard.NextScreen Is Nothing Then Exit Do
+            If nextScreen Is Nothing Then Exit Do
 
-            If StartUpWizard.NextScreen.Type Is GetType(UI.frmNMTaskWiz) Then
+            If nextScreen.Type Is GetType(UI.frmNMTaskWiz) Then
                 Using wizard As New UI.frmNMTaskWiz
                     If wizard.ShowDialog() <> DialogResult.OK Then Continue Do
                 End Using
@@ -49,7 +54,7 @@ Friend Module StartUp
             main.LoadScheduledTasks()
             Events.NotifyLogon()
             Application.Run(main)
-            Exit Do
+            If StartUpWizard.NextScreen Is Nothing Then Exit Do
         Loop
         mode.Shutdown()
     End Sub

@@ -364,6 +364,7 @@ Partial Class MDIMain
         '
         'bsiOpenInMultipleWindows
         '
+        Me.bsiOpenInMultipleWindows.Caption = "Open in &Multiple Windows"
         Me.bsiOpenInMultipleWindows.Id = 93
         Me.bsiOpenInMultipleWindows.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.bciMaster), New DevExpress.XtraBars.LinkPersistInfo(Me.bciTransactions), New DevExpress.XtraBars.LinkPersistInfo(Me.bciReports)})
         Me.bsiOpenInMultipleWindows.Name = "bsiOpenInMultipleWindows"

@@ -645,9 +645,17 @@ eh:
         'File->Exit
         Close()
     End Sub
+    ''' <summary>File > New: the company closes and the setup assistant makes a new one, which then opens.</summary>
     Private Sub mnuNew_Click(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiNew.ItemClick
+        StartUpWizard.NextScreen = New ScreenItem With {.Handler = "frmNMTaskWiz", .Type = GetType(frmNMTaskWiz)}
+        Close()
+        If Not IsDisposed Then StartUpWizard.NextScreen = Nothing
     End Sub
+    ''' <summary>File > Open: the company closes and the start screen opens another.</summary>
     Private Sub mnuOpen_Click(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiOpen.ItemClick
+        StartUpWizard.NextScreen = New ScreenItem With {.Handler = "frmPickATask", .Type = GetType(frmPickATask)}
+        Close()
+        If Not IsDisposed Then StartUpWizard.NextScreen = Nothing
     End Sub
     Private Sub mnuClose_Click(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiClose.ItemClick
         If Not Me.ActiveMdiChild Is Nothing Then CType(Me.ActiveMdiChild, Form).Close()
@@ -677,7 +685,9 @@ eh:
 #Region "Form Closed"
     Private Sub MDIMain_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
         On Error GoTo eh
-
+        RemoveHandler BELMEVEL.Events.ShowReminder, AddressOf HandleReminder
+        RemoveHandler BELMEVEL.Events.BackUp, AddressOf HandleBackUp
+        Call ShutdownVS()
         Exit Sub
 eh:
         Call DisplayException(Err)
@@ -854,17 +864,17 @@ eh:
         HasToAutoBackup = settings.AutoBackup AndAlso Now >= settings.LastBackupDate.AddDays(settings.BackupInterval)
     End Function
 
-    Private Sub BCIMaster_CheckedChanged(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BCIMaster_CheckedChanged(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bciMaster.ItemClick
         BELMEVEL.UI.MasterForm.DefInstance.ShowMultipleWindow = Me.bciMaster.Checked
 
     End Sub
 
-    Private Sub bciTransactions_CheckedChanged(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub bciTransactions_CheckedChanged(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bciTransactions.ItemClick
         BELMEVEL.UI.TransactionForm.DefInstance.ShowMultipleWindow = Me.bciTransactions.Checked
 
     End Sub
 
-    Private Sub bciReports_CheckedChanged(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub bciReports_CheckedChanged(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bciReports.ItemClick
         ReportForm.DefInstance.ShowMultipleWindow = Me.bciReports.Checked
     End Sub
 #End Region
