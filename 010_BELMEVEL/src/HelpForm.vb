@@ -16,18 +16,26 @@ Public Class HelpForm
         Text = caption
         Controls.Add(wbTopic)
         Controls.Add(tvTOC)
-        Dim folder As String = System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Help")
-        If System.IO.Directory.Exists(folder) Then
-            For Each file As String In System.IO.Directory.GetFiles(folder, "*.htm").OrderBy(Function(f) f)
-                Dim title As System.Text.RegularExpressions.Match = System.Text.RegularExpressions.Regex.Match(System.IO.File.ReadAllText(file), "<title>(.*?)</title>", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
-                tvTOC.Nodes.Add(New TreeNode(If(title.Success, title.Groups(1).Value, System.IO.Path.GetFileNameWithoutExtension(file))) With {.Tag = file})
-            Next
-        End If
+        For Each topic As KeyValuePair(Of String, String) In Topics()
+            tvTOC.Nodes.Add(New TreeNode(topic.Key) With {.Tag = topic.Value})
+        Next
         AddHandler tvTOC.AfterSelect, Sub(s, e) wbTopic.DocumentText = System.IO.File.ReadAllText(CStr(e.Node.Tag))
         ShowTOC = tvTOC.Nodes.Count > 0
         ShowTOCForm(ShowTOC)
         ShowTopic(caption)
     End Sub
+
+    ''' <summary>The help topics: the title and file of each page in the Help folder beside the program.</summary>
+    Friend Shared Function Topics() As List(Of KeyValuePair(Of String, String))
+        Dim list As New List(Of KeyValuePair(Of String, String))
+        Dim folder As String = System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Help")
+        If Not System.IO.Directory.Exists(folder) Then Return list
+        For Each file As String In System.IO.Directory.GetFiles(folder, "*.htm").OrderBy(Function(f) f)
+            Dim title As System.Text.RegularExpressions.Match = System.Text.RegularExpressions.Regex.Match(System.IO.File.ReadAllText(file), "<title>(.*?)</title>", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+            list.Add(New KeyValuePair(Of String, String)(If(title.Success, title.Groups(1).Value, System.IO.Path.GetFileNameWithoutExtension(file)), file))
+        Next
+        Return list
+    End Function
 
     ''' <summary>Shows or hides the table of contents.</summary>
     Public Sub ShowTOCForm(ByVal show As Boolean)

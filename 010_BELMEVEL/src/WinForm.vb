@@ -6,10 +6,13 @@ Friend Module WinForm
         If hf IsNot Nothing Then hf.ShowTOCForm(show)
     End Sub
 
-    ''' <summary>Shows or closes the help task pane.</summary>
+    ''' <summary>Shows or closes the help task pane, in the main window's side bar.</summary>
     Friend Sub OpenHelpTaskPane(ByVal show As Boolean)
         If show Then
-            If HelpPane Is Nothing OrElse HelpPane.IsDisposed Then HelpPane = New UI.TaskPane.frmHelpDLG With {.MdiParent = UI.MDIMain.DefInstance, .Text = "Help"}
+            If HelpPane Is Nothing OrElse HelpPane.IsDisposed Then
+                HelpPane = New UI.TaskPane.frmHelpDLG With {.TopLevel = False, .Dock = DockStyle.Fill, .Text = "Help"}
+                UI.MDIMain.DefInstance.ControlBar1.Controls.Add(HelpPane)
+            End If
             HelpPane.Show()
         ElseIf HelpPane IsNot Nothing Then
             HelpPane.Close()

@@ -221,6 +221,27 @@ Public Class ShellTests
     End Sub
 
     <Fact>
+    Public Sub TheSideBarsHelpPaneOpensTheTopicClickedAndViewTaskPaneHidesIt()
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            main.Show()
+            Application.DoEvents()
+            Dim sideBar As Control = CType(ScreenDriving.Field(main, "ControlBar1"), Control)
+            Dim topics As ListBox = sideBar.Controls.OfType(Of Form)().Single().Controls.OfType(Of ListBox)().Single()
+            topics.SelectedItem = "Calendar and Reminders"
+            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(topics, New Object() {EventArgs.Empty})
+            Dim help As HelpForm = main.MdiChildren.OfType(Of HelpForm)().Single()
+            Assert.StartsWith("Calendar and Reminders", help.Controls.OfType(Of DORLEVIA.WebBrowserWrapper)().Single().Text)
+
+            MenuEntry(main, "&View", "Tas&k Pane").PerformClick()
+            Assert.False(sideBar.Visible)
+        Finally
+            main.Hide()
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub UseASampleDBMakesTheSampleCompanyAndOpensIt()
         Try
             ClickLink("llbPracticeUsing")

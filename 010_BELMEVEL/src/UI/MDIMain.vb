@@ -349,6 +349,9 @@ Partial Public Class MDIMain
                 mPer = enumPermission.Granted
             End If
             BELMEVEL.UI.Resources.IsHomePageBlocked = False
+            ' The side bar holds the help task pane.
+            bbiTaskPaneHelp.Checked = True
+            WinForm.OpenHelpTaskPane(True)
             LoadImagesForControls()
             LoadCustomizations()
             InitBottomBar()
@@ -716,8 +719,9 @@ eh:
     Private Sub mnuTaskPane_Activate(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiTaskPane.ItemClick
         If Me.bbiTaskPane.Enabled Then ToggleTaskPane(True)
     End Sub
+    ''' <summary>Shows the side bar with its task pane while View > Task Pane is checked.</summary>
     Friend Sub ToggleTaskPane(ByVal show As Boolean)
-
+        ControlBar1.Visible = show AndAlso bbiTaskPane.Checked
     End Sub
     Private Sub MenuItem3_BeforePopup(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
 
@@ -1033,12 +1037,14 @@ eh:
         WindowFactory.ShowSecutiryProfiles()
     End Sub
 
-    ''' <summary>Shows the help window with that caption beside the screens.</summary>
-    Private Sub ShowHelp(ByVal caption As String)
+    ''' <summary>Shows the help window on the topic of that title (the first topic when none has it).</summary>
+    Friend Sub ShowHelp(ByVal caption As String)
         Dim hf As HelpForm = CType(IsFormOpen(GetType(HelpForm), True), HelpForm)
         If hf Is Nothing Then
             hf = New HelpForm(caption) With {.MdiParent = Me}
             hf.Show()
+        Else
+            hf.ShowTopic(caption)
         End If
     End Sub
 
