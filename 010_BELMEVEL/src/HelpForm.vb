@@ -14,6 +14,7 @@ Public Class HelpForm
 
     Public Sub New(ByVal caption As String)
         Text = caption
+        Size = New Size(640, 480)
         Controls.Add(wbTopic)
         Controls.Add(tvTOC)
         For Each topic As KeyValuePair(Of String, String) In Topics()
