@@ -39,6 +39,14 @@ Imports Common.Payroll.Forms
         ' source and not from a previous binding.
         grd.DataSource = Nothing
         GridView1.Columns.Clear()
+        ' The period shown is the report's; its views are the layouts offered.
+        dtEditStartDate.Value = DisplayOptions.StartDate
+        dtEditEndDate.Value = DisplayOptions.EndDate
+        If CurrentReport.GetViewsList() IsNot Nothing Then
+            For Each view As Object In CurrentReport.GetViewsList()
+                cmbViews.Items.Add(view)
+            Next
+        End If
         grd.DataSource = CurrentReport.DataSource
 
         ' The finalised flag is read before the layout check. With no layouts the grid is left
@@ -193,8 +201,12 @@ Imports Common.Payroll.Forms
         End If
 
     End Sub
+    ''' <summary>Shows the report again for the period in the date boxes.</summary>
     Private Sub RefreshReport(ByVal sender As Object)
-
+        DisplayOptions.StartDate = dtEditStartDate.Value
+        DisplayOptions.EndDate = dtEditEndDate.Value
+        UpdateDataSource()
+        FormatGrid()
     End Sub
 #End Region
 
@@ -202,8 +214,19 @@ Imports Common.Payroll.Forms
     Private Sub DrillDownGratuityDetails()
 
     End Sub
+    ''' <summary>Opens the repayment schedule of the loan in the focused row (the report's table 1, by EmployeeLoanID).</summary>
     Private Sub DrillDownLoanRepaymentDetails()
-
+        Dim loan As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If loan Is Nothing Then Return
+        Dim report As DataSet = CType(grd.DataSource, DataSet)
+        Dim details As DataSet = report.Clone()
+        details.Tables(0).ImportRow(loan)
+        For Each installment As DataRow In report.Tables(1).Select("EmployeeLoanID = " & CInt(loan("EmployeeLoanID")))
+            details.Tables(1).ImportRow(installment)
+        Next
+        Dim f As New frmEmployeeLoanDetails(CInt(loan("EmployeeLoanID")), details, CStr(loan("Employee")) & " - " & CStr(loan("Loan")))
+        f.MdiParent = Me.MdiParent
+        f.Show()
     End Sub
     Private Sub DrillDownPaySlip()
     End Sub

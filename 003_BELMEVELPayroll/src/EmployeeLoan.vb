@@ -184,11 +184,22 @@ Public Class EmployeeLoan
     ''' <summary>
     ''' The base save runs only for a dirty entity whose InternalSave returns True.
     ''' </summary>
+    ''' <summary>The loan's EmployeeLoanID; -1 until it is saved.</summary>
+    Private mKey As Integer = -1
+
+    Public Overrides ReadOnly Property PrimaryKey() As Integer
+        Get
+            Return mKey
+        End Get
+    End Property
+
     Public Overrides Sub Save()
         If bDirty = False Then Exit Sub 'if not dirty, then nothing to save
+        PluginManager.RunPreSave(Me)
         If Me.InternalSave Then
             MyBase.Save()
         End If
+        PluginManager.RunPostSave(Me)
     End Sub
 
     Public Overrides Sub Delete()
@@ -214,12 +225,36 @@ Public Class EmployeeLoan
     Private Function InternalSave() As Boolean
         If Not Me.InternalIsValid Then Return False
 
+        ' The total repaid is the amount with simple interest at the yearly rate over the months
+        ' of the installments.
+        TotalAmount = Math.Round(LoanAmount + LoanAmount * InterestRate / 100D * NoOfInstallment / 12D, 2)
+        Dim values As Object() = {m_iEmployeeID, m_iLoanID, LoanAmount, NoOfInstallment, InterestRate, ApplicationDate, SanctionDate, MaxCarryForwardAmount, TotalAmount, mKey}
+        If mKey = -1 Then
+            mKey = CInt(PayrollQuery.Scalar("INSERT INTO EmployeeLoan (EmployeeID, LoanID, LoanAmount, NoOfInstallment, InterestRate, ApplicationDate, SanctionDate, MaxCarryForwardAmount, TotalAmount) VALUES (@P0, @P1, @P2, @P3, @P4, @P5, @P6, @P7, @P8); SELECT SCOPE_IDENTITY()", values))
+        Else
+            PayrollQuery.Scalar("UPDATE EmployeeLoan SET EmployeeID = @P0, LoanID = @P1, LoanAmount = @P2, NoOfInstallment = @P3, InterestRate = @P4, ApplicationDate = @P5, SanctionDate = @P6, MaxCarryForwardAmount = @P7, TotalAmount = @P8 WHERE EmployeeLoanID = @P9", values)
+        End If
+
         Me.UpdateLoanRepaymentData()
 
         Return True
     End Function
 
+    ''' <summary>
+    ''' The loan's repayment schedule (LoanRepaymentTbl), made again: one installment a month from
+    ''' the month after the sanction, each repaying an equal part of the amount and of the interest
+    ''' (the last one what remains of them).
+    ''' </summary>
     Private Sub UpdateLoanRepaymentData()
+        PayrollQuery.Scalar("DELETE FROM LoanRepaymentTbl WHERE EmployeeLoanID = @P0", mKey)
+        If NoOfInstallment <= 0 Then Return
+        Dim interest As Decimal = TotalAmount - LoanAmount
+        Dim principalPart As Decimal = Math.Round(LoanAmount / NoOfInstallment, 2), interestPart As Decimal = Math.Round(interest / NoOfInstallment, 2)
+        For i As Integer = 1 To NoOfInstallment
+            Dim principal As Decimal = If(i = NoOfInstallment, LoanAmount - principalPart * (NoOfInstallment - 1), principalPart)
+            Dim interestDue As Decimal = If(i = NoOfInstallment, interest - interestPart * (NoOfInstallment - 1), interestPart)
+            PayrollQuery.Scalar("INSERT INTO LoanRepaymentTbl (EmployeeLoanID, InstallmentNo, RepayDate, Principal, Interest, Amount) VALUES (@P0, @P1, @P2, @P3, @P4, @P5)", mKey, i, SanctionDate.Date.AddMonths(i), principal, interestDue, principal + interestDue)
+        Next
     End Sub
 
 #End Region

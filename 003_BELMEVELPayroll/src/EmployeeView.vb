@@ -47,11 +47,30 @@ Public Class EmployeeView
         End Using
     End Function
 
+    ''' <summary>
+    ''' Stores the employee the screen is saving (Cache.DMLCache.SavingRecord: each input in the
+    ''' EmployeeMaster column its Tag names): a new one (id 0) is added and its EmpID becomes the
+    ''' record's key, another replaces the stored row of EmpID id. False without a name.
+    ''' </summary>
     Public Function Save(ByVal id As Integer) As Boolean Implements IEmployeeView.Save
-        Using cn = Open(), cmd As New System.Data.SqlClient.SqlCommand("SELECT COUNT(*) FROM EmployeeMaster WHERE EmpID = @id", cn)
-            cmd.Parameters.AddWithValue("@id", id)
-            Return CInt(cmd.ExecuteScalar()) > 0
+        Dim fields As Dictionary(Of String, Control) = Cache.DMLCache.SavingRecord.Fields
+        If Not fields.ContainsKey("FullName") OrElse fields("FullName").Text.Trim() = "" Then Return False
+        Using cn = Open(), cmd As New System.Data.SqlClient.SqlCommand("", cn)
+            Dim names As New List(Of String)
+            For Each field As KeyValuePair(Of String, Control) In fields
+                names.Add(field.Key)
+                cmd.Parameters.AddWithValue("@p" & names.Count, Cache.DMLCache.SavingRecord.ValueOf(field.Value))
+            Next
+            If id = 0 Then
+                cmd.CommandText = "INSERT INTO EmployeeMaster (" & String.Join(", ", names) & ") VALUES (" & String.Join(", ", names.Select(Function(n, i) "@p" & (i + 1))) & "); SELECT SCOPE_IDENTITY()"
+                Cache.DMLCache.SavingRecord.Panel.DataID = CInt(cmd.ExecuteScalar())
+            Else
+                cmd.CommandText = "UPDATE EmployeeMaster SET " & String.Join(", ", names.Select(Function(n, i) n & " = @p" & (i + 1))) & " WHERE EmpID = @id"
+                cmd.Parameters.AddWithValue("@id", id)
+                cmd.ExecuteNonQuery()
+            End If
         End Using
+        Return True
     End Function
 
     Public Sub Delete(ByVal id As Integer) Implements IEmployeeView.Delete

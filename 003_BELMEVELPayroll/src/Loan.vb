@@ -79,12 +79,21 @@ Public Class Loan
         End Set
     End Property
 
+    Private m_LoanName As String
     Public Property LoanName() As String Implements ILoan.LoanName
         Get
+            Return m_LoanName
         End Get
         Set(ByVal value As String)
+            m_LoanName = value
         End Set
     End Property
+
+    ''' <summary>Reads the loan type ID back from LoanMaster (nothing to read for a new one).</summary>
+    Public Overrides Sub Reload()
+        If m_ID = 0 Then Return
+        m_LoanName = CStr(PayrollQuery.Scalar("SELECT LoanName FROM LoanMaster WHERE LoanID = @P0", m_ID))
+    End Sub
 
     Protected Overrides Function GetView() As IBaseView
 
@@ -96,8 +105,15 @@ Public Class Loan
 
     End Function
 
+    ''' <summary>Adds the loan type to LoanMaster (ID 0) or stores its new name; the business-logic plug-ins run around it.</summary>
     Public Overrides Sub Save()
-
+        PluginManager.RunPreSave(Me)
+        If m_ID = 0 Then
+            m_ID = CInt(PayrollQuery.Scalar("INSERT INTO LoanMaster (LoanName) VALUES (@P0); SELECT SCOPE_IDENTITY()", m_LoanName))
+        Else
+            PayrollQuery.Scalar("UPDATE LoanMaster SET LoanName = @P0 WHERE LoanID = @P1", m_LoanName, m_ID)
+        End If
+        PluginManager.RunPostSave(Me)
     End Sub
 
     ''' <summary>
@@ -108,7 +124,9 @@ Public Class Loan
     End Sub
 
     Public Overrides Sub Delete()
-
+        PluginManager.RunPreDelete(Me)
+        PayrollQuery.Scalar("DELETE FROM LoanMaster WHERE LoanID = @P0", m_ID)
+        PluginManager.RunPostDelete(Me)
     End Sub
 
     Private Function InternalIsValid() As Boolean

@@ -256,10 +256,33 @@ Public Class PaymentHead
 		MyBase.IsValid()
 		Return InternalIsValid()
 	End Function
+	''' <summary>Allowance or deduction.</summary>
+	Public Property HeadType As Enums.ePaymentHeadType
+
+	Private _key As Integer
+
+	Public Overrides ReadOnly Property PrimaryKey() As Integer
+		Get
+			Return _key
+		End Get
+	End Property
+
+	''' <summary>
+	''' Adds the head to PaymentHeads, or stores it again once it is saved; the business-logic
+	''' plug-ins run before and after.
+	''' </summary>
 	Public Overrides Sub Save()
+		PluginManager.RunPreSave(Me)
 		' The base save runs before this entity's XML is executed against the data store.
 		MyBase.Save()
+		Dim values As Object() = {Name, Abbreviation, PrintName, CInt(HeadType), IsBlocked, PrintInPaySlip, Taxable, Tax, CInt(TaxSign), AffectsESIC, AffectsPF, UseForGratuity, _key}
+		If _key = 0 Then
+			_key = CInt(PayrollQuery.Scalar("INSERT INTO PaymentHeads (Name, Abbreviation, PrintName, HeadType, IsBlocked, PrintInPaySlip, Taxable, Tax, TaxSign, AffectsESIC, AffectsPF, UseForGratuity) VALUES (@P0, @P1, @P2, @P3, @P4, @P5, @P6, @P7, @P8, @P9, @P10, @P11); SELECT SCOPE_IDENTITY()", values))
+		Else
+			PayrollQuery.Scalar("UPDATE PaymentHeads SET Name = @P0, Abbreviation = @P1, PrintName = @P2, HeadType = @P3, IsBlocked = @P4, PrintInPaySlip = @P5, Taxable = @P6, Tax = @P7, TaxSign = @P8, AffectsESIC = @P9, AffectsPF = @P10, UseForGratuity = @P11 WHERE ID = @P12", values)
+		End If
 		M_DbDataStore.ExecuteQuery(Me.GetXML)
+		PluginManager.RunPostSave(Me)
 	End Sub
 
 	Public Overridable Overloads Sub SaveAs(ByVal newName As String) Implements IPaymentHead.SaveAs
@@ -359,6 +382,7 @@ Public Class PaymentHeadsView
 	Public Overridable Overloads Function CreatePaymentHeads() As IPaymentHead Implements IPaymentHeadView.CreatePaymentHeads
 		Dim paymentHead As IPaymentHead
 		paymentHead = New PaymentHead(Me)
+		_heads.Add(paymentHead)
 		Return paymentHead
 	End Function
 
@@ -385,10 +409,13 @@ Public Class PaymentHeadsView
 		End Get
 	End Property
 
+	''' <summary>The heads made by this view (CreatePaymentHeads).</summary>
+	Private ReadOnly _heads As New List(Of IPaymentHead)
+
 	''' <summary>Saves every payment head the view holds.</summary>
 	Public Sub Save() Implements IPaymentHeadView.Save
-		For i As Integer = 0 To Count - 1
-			CType(GetEntity(i), IBaseMasterEntity).Save()
+		For Each head As IPaymentHead In _heads
+			CType(head, IBaseMasterEntity).Save()
 		Next
 	End Sub
 

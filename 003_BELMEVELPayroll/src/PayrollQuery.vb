@@ -4,12 +4,12 @@ Imports System.Data.SqlClient
 ''' Runs the payroll ledger and grade SQL on the company database, values as parameters.
 ''' </summary>
 Friend Module PayrollQuery
-    ''' <summary>The rows of sql; values gives @P0, @P1... in order.</summary>
+    ''' <summary>The rows of sql; values gives @P0, @P1... in order (Nothing as NULL).</summary>
     Friend Function Table(ByVal sql As String, ByVal ParamArray values() As Object) As DataTable
         Dim result As New DataTable()
         Using da As New SqlDataAdapter(sql, BELMEVEL.Constants.strConn)
             For i As Integer = 0 To values.Length - 1
-                da.SelectCommand.Parameters.AddWithValue("@P" & i, values(i))
+                da.SelectCommand.Parameters.AddWithValue("@P" & i, If(values(i), DBNull.Value))
             Next
             da.Fill(result)
         End Using
@@ -20,7 +20,7 @@ Friend Module PayrollQuery
     Friend Function Scalar(ByVal sql As String, ByVal ParamArray values() As Object) As Object
         Using cn As New SqlConnection(BELMEVEL.Constants.strConn), cmd As New SqlCommand(sql, cn)
             For i As Integer = 0 To values.Length - 1
-                cmd.Parameters.AddWithValue("@P" & i, values(i))
+                cmd.Parameters.AddWithValue("@P" & i, If(values(i), DBNull.Value))
             Next
             cn.Open()
             Return cmd.ExecuteScalar()

@@ -260,7 +260,7 @@ Friend Class frmEmpLoan
     End Sub
 
     Private Sub frmEmpLoan_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
+        Me.TvwMain.Nodes.Add(CStr(TPId.IDnone), "Employee Loans").Tag = TPId.IDGroup
         Me.EmptyFill()
 
     End Sub

@@ -452,6 +452,9 @@ Partial Friend Class frmEmployeeMaster : Inherits MasterBaseNew : Implements IDa
         If m_pnlMaster.DataIDExists = False Then
             Me.dtJoiningDate.Validate()
         End If
+        ' The screen starts on a new employee, its lists filled as choosing a view fills them.
+        CreateNew()
+        cmbUnderView_SelectedIndexChanged(cmbUnderView, EventArgs.Empty)
     End Sub
 
     Private Sub txtDummy_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -56,6 +56,9 @@ Friend Class frmFormulaDetails
     ''' one.
     ''' </summary>
     Public Sub New(ByVal paymentHead As Enums.ePaymentHeadType)
+        InitializeComponent()
+        payHeadType = paymentHead
+        Text = If(paymentHead = Enums.ePaymentHeadType.Allowance, "Allowance Formulas", "Deduction Formulas")
     End Sub
 
 #End Region
@@ -88,14 +91,34 @@ Friend Class frmFormulaDetails
     ''' from reaching the focused control. Returning False lets normal processing continue.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub FillAllowance()
+        ' A formula's base is made of the other heads (allowances and deductions alike).
+        For Each list As Landevel.UI.XpCheckedListBox2 In New Landevel.UI.XpCheckedListBox2() {listPercentOldAllow, listSlabOldAllow}
+            list.DataSource = PayrollQuery.Table("SELECT ID, Name FROM PaymentHeads ORDER BY Name")
+            list.DisplayMember = "Name"
+            list.ValueMember = "ID"
+        Next
     End Sub
 
 #Region " - Grid Fill,Formatting And Validations - "
 
     Private Sub FillGrid()
+        Dim formulas As DataTable = PayrollQuery.Table("SELECT ID, FormulaType, FormulaStartDate, FormulaEndDate, MinAmount, MaxAmount, ApplyToAll, IsBlock FROM PaymentHeadFormula WHERE PaymentHeadID = @P0 ORDER BY FormulaStartDate", If(cmbUnderView.SelectedValue, 0))
+        grd.RowCount = formulas.Rows.Count
+        For r As Integer = 1 To formulas.Rows.Count
+            Dim f As DataRow = formulas.Rows(r - 1)
+            SetValueInGrid(r, 1, CStr(f("ID")))
+            SetValueInGrid(r, ColPosition.FormulaType, CType(CInt(f("FormulaType")), Enums.eFormulaType).ToString())
+            SetValueInGrid(r, ColPosition.StartDate, If(IsDBNull(f("FormulaStartDate")), "", CDate(f("FormulaStartDate")).ToShortDateString()))
+            SetValueInGrid(r, ColPosition.EndDate, If(IsDBNull(f("FormulaEndDate")), "", CDate(f("FormulaEndDate")).ToShortDateString()))
+            SetValueInGrid(r, ColPosition.MinAmount, If(IsDBNull(f("MinAmount")), "", CStr(f("MinAmount"))), Syncfusion.Windows.Forms.Grid.GridHorizontalAlignment.Right)
+            SetValueInGrid(r, ColPosition.MaxAmount, If(IsDBNull(f("MaxAmount")), "", CStr(f("MaxAmount"))), Syncfusion.Windows.Forms.Grid.GridHorizontalAlignment.Right)
+            SetValueInGrid(r, ColPosition.ApplyAll, If(CBool(f("ApplyToAll")), "Yes", "No"))
+            SetValueInGrid(r, ColPosition.IsBlocked, If(CBool(f("IsBlock")), "Yes", "No"))
+        Next
     End Sub
 
     Private Sub FillGridAfterDelete()
@@ -103,11 +126,37 @@ Friend Class frmFormulaDetails
     End Sub
 
     Private Sub FillPaymentHeadCombo()
-
+        ' The screen's view list (cmbUnderView) chooses the head whose formulas are entered.
+        RemoveHandler cmbUnderView.SelectedIndexChanged, AddressOf cmbUnderView_SelectedIndexChanged
+        cmbUnderView.DisplayMember = "Name"
+        cmbUnderView.ValueMember = "ID"
+        cmbUnderView.DataSource = PayrollQuery.Table("SELECT ID, Name FROM PaymentHeads WHERE HeadType = @P0 ORDER BY Name", CInt(payHeadType))
+        AddHandler cmbUnderView.SelectedIndexChanged, AddressOf cmbUnderView_SelectedIndexChanged
     End Sub
 
     Private Sub DefaultValues()
-
+        ' A new formula: for all employees from the start of this year, with no end, a flat amount.
+        dtFormulaStartDate.Value = New Date(Today.Year, 1, 1)
+        dtFormulaEndDate.Checked = False
+        rGroupScopeOfFormula.SelectedIndex = 0
+        rGroupFormulaType.SelectedIndex = 0
+        rGroupSlabValue.SelectedIndex = 0
+        cmbRoundOff.SelectedIndex = 0
+        For Each input As Control In New Control() {txtMinAmt, txtMaxAmt, txtFixAmt, txtPercent, txtSlabElseAmt}
+            input.Text = ""
+        Next
+        For Each list As Landevel.UI.XpCheckedListBox2 In New Landevel.UI.XpCheckedListBox2() {listPercentOldAllow, listPercentBasicType, listSlabOldAllow, listSlabBasicTypeOld}
+            list.UnCheckAll()
+        Next
+        chkFixPerDay.Checked = False
+        chkAttendance.Checked = False
+        chkBlockFormula.Checked = False
+        SlabGrid.RowCount = 5
+        For r As Integer = 1 To SlabGrid.RowCount
+            For c As Integer = SlabColumns.StartAmount To SlabColumns.Value
+                SlabGrid(r, c).Text = ""
+            Next
+        Next
     End Sub
 
     Public Sub AddFormula()
@@ -142,12 +191,26 @@ Friend Class frmFormulaDetails
     ''' When the caller leaves out the alignments, the text is placed left and vertically centred.
     ''' </summary>
     Private Sub SetValueInGrid(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal value As String, Optional ByVal horizAlign As Syncfusion.Windows.Forms.Grid.GridHorizontalAlignment = Syncfusion.Windows.Forms.Grid.GridHorizontalAlignment.Left, Optional ByVal verticalAlign As Syncfusion.Windows.Forms.Grid.GridVerticalAlignment = Syncfusion.Windows.Forms.Grid.GridVerticalAlignment.Middle)
+        grd(rowIndex, colIndex).Text = value
+        grd(rowIndex, colIndex).HorizontalAlignment = horizAlign
+        grd(rowIndex, colIndex).VerticalAlignment = verticalAlign
     End Sub
 
     Private Sub FormatGrid()
+        grd.ColCount = ColPosition.IsBlocked
+        grd.ColWidths(1) = 0
+        Dim captions As String() = {"Type", "From", "To", "Minimum", "Maximum", "All", "Blocked"}
+        For c As Integer = ColPosition.FormulaType To ColPosition.IsBlocked
+            grd(0, c).Text = captions(c - ColPosition.FormulaType)
+        Next
     End Sub
 
     Private Sub FormatSlabGrid()
+        SlabGrid.ColCount = SlabColumns.Value
+        SlabGrid.ColWidths(1) = 0
+        SlabGrid(0, SlabColumns.StartAmount).Text = "From"
+        SlabGrid(0, SlabColumns.EndAmount).Text = "To"
+        SlabGrid(0, SlabColumns.Value).Text = "Value"
     End Sub
 
     Private Sub FormatSubTotalSlabGrid()
@@ -155,26 +218,32 @@ Friend Class frmFormulaDetails
     End Sub
 
     Private Sub FillAllCombo()
+        FillLocation()
+        FillCategory()
+        FillDepartment()
+        FillDesignation()
+        FillGrade()
+        FillAllowance()
     End Sub
 
     Private Sub FillCategory()
-
+        cmbCategory.FillData(PayrollQuery.Table("SELECT CategoryID, Category FROM Category ORDER BY Category"), "CategoryID", "Category")
     End Sub
 
     Private Sub FillDepartment()
-
+        cmbDepartment.FillData(PayrollQuery.Table("SELECT DeptID, Department FROM Department ORDER BY Department"), "DeptID", "Department")
     End Sub
 
     Private Sub FillDesignation()
-
+        cmbDesignation.FillData(PayrollQuery.Table("SELECT DesignationID, Designation FROM Designation ORDER BY Designation"), "DesignationID", "Designation")
     End Sub
 
     Private Sub FillGrade()
-
+        cmbGrade.FillData(PayrollQuery.Table("SELECT GradeID, Grade FROM Grade ORDER BY Grade"), "GradeID", "Grade")
     End Sub
 
     Private Sub FillLocation()
-
+        cmbLocation.FillData(PayrollQuery.Table("SELECT LocationID, Location FROM Location ORDER BY Location"), "LocationID", "Location")
     End Sub
 
     Private Sub FillUnitofMeasure()
@@ -200,7 +269,11 @@ Friend Class frmFormulaDetails
 #Region " - Save Related -"
 
     Private Function SaveData() As Boolean
-
+        If cmbUnderView.SelectedValue Is Nothing Then Return False
+        If Not SaveFormula(CInt(cmbUnderView.SelectedValue), dtFormulaStartDate.Value.Date, If(dtFormulaEndDate.Checked, dtFormulaEndDate.Value.Date, Date.MinValue)) Then Return False
+        FillGrid()
+        DefaultValues()
+        Return True
     End Function
 
     Private Function SaveAsData(ByVal newStartDate As Date, ByVal newEndDate As Date) As Boolean
@@ -236,13 +309,32 @@ Friend Class frmFormulaDetails
     ''' arguments reaches this version, not the parameterless Sub.
     ''' </summary>
     Private Function SaveFormula(ByVal HeadID As Integer, ByVal formulaStartDate As Date, ByVal formulaEndDate As Date) As Boolean
-
+        Dim factory As New PaymentHeadFactory
+        Dim specific As Boolean = rGroupScopeOfFormula.SelectedIndex = 1
+        Dim scope As Func(Of Landevel.UI.XpLookUpComboBox, Integer) = Function(combo) If(specific AndAlso combo.EditValue IsNot Nothing AndAlso Not IsDBNull(combo.EditValue), CInt(combo.EditValue), 0)
+        factory.InsertPaymentHeadDetails(HeadID, chkBlockFormula.Checked, formulaStartDate, formulaEndDate, Not specific,
+            scope(cmbLocation), scope(cmbCategory), scope(cmbDepartment), scope(cmbDesignation), scope(cmbGrade),
+            CDec(Val(txtMinAmt.Text)), CDec(Val(txtMaxAmt.Text)), CByte(cmbRoundOff.SelectedIndex), chkAttendance.Checked,
+            "", 0, 0, 0, 0, CByte(rGroupFormulaType.SelectedIndex), CDec(Val(txtFixAmt.Text)), chkFixPerDay.Checked, CDec(Val(txtPercent.Text)),
+            GetMarkedListItem(listPercentOldAllow), False, "", "", GetMarkedListItem(listSlabOldAllow), CByte(rGroupSlabValue.SelectedIndex),
+            String.Join(",", listPercentBasicType.CheckedItems.Cast(Of Object)()), String.Join(",", listSlabBasicTypeOld.CheckedItems.Cast(Of Object)()),
+            CDec(Val(txtSlabElseAmt.Text)), False, 0, 0, 0, 0)
+        If rGroupFormulaType.SelectedIndex = Enums.eFormulaType.Slab Then
+            Dim formulaID As Integer = CInt(PayrollQuery.Scalar("SELECT MAX(ID) FROM PaymentHeadFormula WHERE PaymentHeadID = @P0", HeadID))
+            For r As Integer = 1 To SlabGrid.RowCount
+                If SlabGrid(r, SlabColumns.Value).Text.Trim() = "" Then Continue For
+                factory.InsertPaymentHeadSlabDetails(formulaID, CDec(Val(SlabGrid(r, SlabColumns.StartAmount).Text)), CDec(Val(SlabGrid(r, SlabColumns.EndAmount).Text)), CDec(Val(SlabGrid(r, SlabColumns.Value).Text)))
+            Next
+        End If
+        Return True
     End Function
     ''' <summary>
     ''' listListbox is ByRef, so assigning it here would replace the caller's reference. When HeadID
     ''' is omitted it is 0.
     ''' </summary>
     Private Function GetMarkedListItem(ByRef listListbox As Landevel.UI.XpCheckedListBox2, Optional ByVal HeadID As Integer = 0) As String
+        ' The IDs of the checked heads, comma separated.
+        Return String.Join(",", listListbox.CheckedItems.Cast(Of DataRowView)().Select(Function(r) CStr(r("ID"))))
     End Function
 
 
@@ -278,8 +370,13 @@ Friend Class frmFormulaDetails
     Private Sub frmFormulaDetails_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
     End Sub
 
-    Private Sub frmPymtHeadDtls_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-
+    Private Sub frmPymtHeadDtls_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        FillAllCombo()
+        FillPaymentHeadCombo()
+        FormatGrid()
+        FormatSlabGrid()
+        DefaultValues()
+        FillGrid()
     End Sub
 
     Private Sub frmPymtHeadDtls_Closing(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs)
@@ -457,6 +554,7 @@ Friend Class frmFormulaDetails
     ''' Overrides the base class handler. Base behaviour runs only if this method calls MyBase.
     ''' </summary>
     Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        FillGrid()
     End Sub
 
     Private Sub cmbUnits_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -602,11 +700,11 @@ Friend Class frmFormulaDetails
 #Region " Interface "
 
     Public Sub CancelEntry() Implements IDataEntry.CancelEntry
-
+        DefaultValues()
     End Sub
 
     Public Sub CreateNew() Implements IDataEntry.CreateNew
-
+        DefaultValues()
     End Sub
 
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
@@ -622,7 +720,7 @@ Friend Class frmFormulaDetails
     End Sub
 
     Public Function Save() As Boolean Implements IDataEntry.Save
-
+        Return SaveData()
     End Function
 
     Public Function SaveAs() As Boolean Implements IDataEntry.SaveAs
@@ -637,10 +735,11 @@ Friend Class frmFormulaDetails
     End Sub
 
     Public Function GetWindowID() As String Implements IWindowID.GetWindowID
+        Return If(payHeadType = Enums.ePaymentHeadType.Allowance, BELMEVEL.WID.Payroll.Others.PaymentHeadDetailsAllowance, BELMEVEL.WID.Payroll.Others.PaymentHeadDetailsDeductions)
     End Function
 
     Public Function GetMultiUserSecurityID() As MultiUserSecurity Implements IMultiUserSecurity.GetMultiUserSecurityID
-
+        Return MultiUserSecurity.Payroll_PaymentHead
     End Function
 
 #End Region

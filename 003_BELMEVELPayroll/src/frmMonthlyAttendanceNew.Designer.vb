@@ -7,8 +7,46 @@ Partial Class frmMonthlyAttendanceNew
     Private components As System.ComponentModel.IContainer
     Public ToolTip1 As System.Windows.Forms.ToolTip
 
+    ''' <summary>
+    ''' The month and the marking of many days at once (Panel1) above the grid of the employees'
+    ''' days (grd: a row per employee, a column per day of the month), and the bar's Save, Reset
+    ''' and Close.
+    ''' </summary>
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        Me.Panel1 = New System.Windows.Forms.Panel With {.Name = "Panel1", .Dock = System.Windows.Forms.DockStyle.Top, .Height = 34}
+        Me.lblMonthYear = New System.Windows.Forms.Label With {.Name = "lblMonthYear", .Text = "Month", .AutoSize = True, .Location = New System.Drawing.Point(6, 9)}
+        Me.dtMonthYear = New Landevel.UI.XpDateTimePicker2 With {.Name = "dtMonthYear", .Location = New System.Drawing.Point(50, 5), .Width = 130, .CustomFormat = "MMMM yyyy", .Format = System.Windows.Forms.DateTimePickerFormat.Custom}
+        Me.btnShowDetails = New Landevel.UI.XpButton2 With {.Name = "btnShowDetails", .Text = "Show", .Location = New System.Drawing.Point(186, 4), .Width = 60}
+        Me.pnlMark = New System.Windows.Forms.Panel With {.Name = "pnlMark", .Location = New System.Drawing.Point(260, 0), .Size = New System.Drawing.Size(420, 32)}
+        Me.lblMark = New System.Windows.Forms.Label With {.Name = "lblMark", .Text = "Mark", .AutoSize = True, .Location = New System.Drawing.Point(4, 9)}
+        Me.cmbStatus = New Landevel.UI.XpComboBox2 With {.Name = "cmbStatus", .Location = New System.Drawing.Point(44, 5), .Width = 70}
+        Me.cmbStatus.Items.AddRange(New Object() {P_Present, AB_Absent, HDP_HalfDayPresent, HDA_HalfDayAbsent, LE_Leave, WO_WeeklyOff, CH_CompanyHoliday, OT_OverTime, NOJ_NotJoined})
+        Me.cmbChoice = New Landevel.UI.XpComboBox2 With {.Name = "cmbChoice", .Location = New System.Drawing.Point(120, 5), .Width = 150}
+        Me.cmbChoice.Items.AddRange(New Object() {"on the days not marked", "on all days"})
+        Me.cmdMark = New Landevel.UI.XpButton2 With {.Name = "cmdMark", .Text = "Mark", .Location = New System.Drawing.Point(276, 4), .Width = 60}
+        Me.pnlMark.Controls.AddRange(New System.Windows.Forms.Control() {Me.lblMark, Me.cmbStatus, Me.cmbChoice, Me.cmdMark})
+        Me.Panel1.Controls.AddRange(New System.Windows.Forms.Control() {Me.lblMonthYear, Me.dtMonthYear, Me.btnShowDetails, Me.pnlMark})
+        Me.grd = New GridExtensions.DataEntryGrid With {.Name = "grd", .Dock = System.Windows.Forms.DockStyle.Fill}
+        Me.BarManager1 = New DevExpress.XtraBars.BarManager(Me.components)
+        Me.Bar1 = New DevExpress.XtraBars.Bar With {.BarName = "Bar1", .Text = "Attendance", .DockStyle = DevExpress.XtraBars.BarDockStyle.Top}
+        Me.BarSave = New DevExpress.XtraBars.BarButtonItem With {.Caption = "Save", .Name = "BarSave", .Id = 0}
+        Me.BarReset = New DevExpress.XtraBars.BarButtonItem With {.Caption = "Reset", .Name = "BarReset", .Id = 1}
+        Me.BarClose = New DevExpress.XtraBars.BarButtonItem With {.Caption = "Close", .Name = "BarClose", .Id = 2}
+        CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.BarManager1.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.Bar1})
+        Me.BarManager1.Form = Me
+        Me.BarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.BarSave, Me.BarReset, Me.BarClose})
+        Me.BarManager1.MaxItemId = 3
+        Me.Bar1.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.BarSave), New DevExpress.XtraBars.LinkPersistInfo(Me.BarReset), New DevExpress.XtraBars.LinkPersistInfo(Me.BarClose)})
+        Me.ClientSize = New System.Drawing.Size(900, 460)
+        Me.Controls.Add(Me.grd)
+        Me.Controls.Add(Me.Panel1)
+        CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.Name = "frmMonthlyAttendanceNew"
+        Me.Text = "Monthly Attendance"
     End Sub
 
     Public WithEvents cmbChoice As Landevel.UI.XpComboBox2

@@ -96,12 +96,40 @@ Friend Class frmMonthlyAttendanceNew
     End Enum
 
     Public Sub New()
+        InitializeComponent()
+        dsAttLedger = New Attendance()
     End Sub
 
     Private Sub Save()
+        grd.SaveGrid()
+        SaveData()
+        MessageBox.Show("Attendance saved.", Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
+    ''' <summary>The marks, in the order their index is stored (D_Attendance_Daily.MARK).</summary>
+    Private Shared ReadOnly Marks As String() = {P_Present, AB_Absent, HDP_HalfDayPresent, HDA_HalfDayAbsent, LE_Leave, WO_WeeklyOff, CH_CompanyHoliday, OT_OverTime, NOJ_NotJoined}
+
+    ''' <summary>The part of a day marked mark that is paid.</summary>
+    Private Shared Function PaidPart(ByVal mark As String) As Double
+        Select Case mark
+            Case AB_Absent, NOJ_NotJoined : Return 0
+            Case HDP_HalfDayPresent, HDA_HalfDayAbsent : Return 0.5
+            Case Else : Return 1
+        End Select
+    End Function
+
     Private Sub SaveData()
+        ' Each marked day is stored (replacing the day's mark kept before) with the part of the day it
+        ' is paid for: present, leave, weekly off, holiday and overtime a whole day, a half day half.
+        For r As Integer = 1 To grd.RowCount
+            Dim empID As Integer = CInt(grd(r, ECol.ExtraInfo).Text)
+            For day As Integer = 1 To iNoOfDaysInMonth
+                Dim mark As String = grd(r, ECol.EmpName + day).Text.Trim().ToUpper()
+                Dim index As Integer = Array.IndexOf(Marks, mark)
+                If index < 0 Then Continue For
+                dsAttLedger.InsertDailyAttendance(fromDate.AddDays(day - 1), empID, PaidPart(mark), 0, False, index, 0, 0, False, False, 0, 0)
+            Next
+        Next
     End Sub
 
     Private Sub DeleteData()
@@ -158,15 +186,51 @@ Friend Class frmMonthlyAttendanceNew
     End Sub
 
     Private Sub FillEmpAttendDetails()
+        ' The marks stored for the month.
+        dtAttendance = PayrollQuery.Table("SELECT EMP_ID, Dated, MARK FROM D_Attendance_Daily WHERE Dated >= @P0 AND Dated <= @P1", fromDate, toDate)
+        For r As Integer = 1 To grd.RowCount
+            For Each day As DataRow In dtAttendance.Select("EMP_ID = " & grd(r, ECol.ExtraInfo).Text)
+                Dim index As Integer = CInt(Val(day("MARK")))
+                If index >= 0 AndAlso index < Marks.Length Then grd(r, ECol.EmpName + CDate(day("Dated")).Day).Text = Marks(index)
+            Next
+        Next
     End Sub
 
     Private Sub ShowEmployees(Optional ByVal filterQuery As String = "")
-
-
+        ' The employees working in the month, a row each (his EmpID hidden in the first column), with
+        ' a column per day of the month.
+        fromDate = New Date(dtMonthYear.Value.Year, dtMonthYear.Value.Month, 1)
+        toDate = fromDate.AddMonths(1).AddDays(-1)
+        iNoOfDaysInMonth = CShort(toDate.Day)
+        dtEmp = PayrollQuery.Table("SELECT EmpID, FullName FROM EmployeeMaster WHERE (JoinDate IS NULL OR JoinDate <= @P0) AND (LeftDate IS NULL OR LeftDate >= @P1) ORDER BY FullName", toDate, fromDate)
+        grd.ColCount = ECol.EmpName + iNoOfDaysInMonth
+        grd.RowCount = dtEmp.Rows.Count
+        grd.ColWidths(ECol.ExtraInfo) = 0
+        grd.ColWidths(ECol.EmpName) = 160
+        grd(0, ECol.EmpName).Text = "Employee"
+        For day As Integer = 1 To iNoOfDaysInMonth
+            grd(0, ECol.EmpName + day).Text = CStr(day)
+            grd.ColWidths(ECol.EmpName + day) = 34
+        Next
+        For r As Integer = 1 To dtEmp.Rows.Count
+            grd(r, ECol.ExtraInfo).Text = CStr(dtEmp.Rows(r - 1)("EmpID"))
+            grd(r, ECol.EmpName).Text = CStr(dtEmp.Rows(r - 1)("FullName"))
+            grd(r, ECol.EmpName).ReadOnly = True
+            For day As Integer = 1 To iNoOfDaysInMonth
+                grd(r, ECol.EmpName + day).Text = ""
+            Next
+        Next
+        FillEmpAttendDetails()
     End Sub
 
     Private Sub MarkAttendance()
-
+        ' The mark chosen goes on each employee's days: only those not marked yet, or all of them.
+        If cmbStatus.SelectedIndex < 0 Then Return
+        For r As Integer = 1 To grd.RowCount
+            For day As Integer = 1 To iNoOfDaysInMonth
+                If cmbChoice.SelectedIndex = 1 OrElse grd(r, ECol.EmpName + day).Text.Trim() = "" Then grd(r, ECol.EmpName + day).Text = Marks(cmbStatus.SelectedIndex)
+            Next
+        Next
     End Sub
 
     Private Sub SetDayDetails()
@@ -215,8 +279,11 @@ Friend Class frmMonthlyAttendanceNew
         Return False
     End Function
 
-    Private Sub frmMonthlyAttendanceNew_Load(ByVal sender As Object, ByVal e As System.EventArgs)
-
+    Private Sub frmMonthlyAttendanceNew_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        dtMonthYear.Value = New Date(Today.Year, Today.Month, 1)
+        cmbStatus.SelectedIndex = 0
+        cmbChoice.SelectedIndex = 0
+        ShowEmployees()
     End Sub
 
     Private Sub frmMonthlyAttendanceNew_Closing(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs)
@@ -261,17 +328,16 @@ Friend Class frmMonthlyAttendanceNew
 
     End Sub
 
-    Private Sub BarReset_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-
+    Private Sub BarReset_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarReset.ItemClick
+        ShowEmployees()
     End Sub
 
-    Private Sub BarSave_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-
-
+    Private Sub BarSave_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarSave.ItemClick
+        Save()
     End Sub
 
-    Private Sub BarClose_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-
+    Private Sub BarClose_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarClose.ItemClick
+        Close()
     End Sub
 
     Private Sub btnLegends_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -287,17 +353,17 @@ Friend Class frmMonthlyAttendanceNew
 
     End Sub
 
-    Private Sub cmdMark_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+    Private Sub cmdMark_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMark.Click
+        MarkAttendance()
     End Sub
 
-    Private Sub btnShowDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+    Private Sub btnShowDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShowDetails.Click
+        ShowEmployees()
     End Sub
 
 
     Public Function GetWindowID() As String Implements IWindowID.GetWindowID
-        Return Nothing
+        Return BELMEVEL.WID.Payroll.Others.MonthlyAttendance
     End Function
 
     Public Sub ShowCustomize(ByVal eTab As BELMEVEL.eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements IReportForm.ShowCustomize

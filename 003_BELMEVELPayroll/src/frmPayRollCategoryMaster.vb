@@ -150,6 +150,7 @@ Partial Friend Class frmPayRollCategoryMaster
         ' The entity is filled from the controls first, so the save writes what is on screen.
         view.SetEntityFromView()
         view.Save()
+        Return True
     End Function
 
 
@@ -159,7 +160,8 @@ Partial Friend Class frmPayRollCategoryMaster
     ''' <summary>
     ''' Unlike the payment head form, this form does not record currentCategory on load.
     ''' </summary>
-    Private Sub frmCategoryMaster_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmCategoryMaster_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        view = New PayRollCategoryView(Me)
         Me.Status = FormStatus.Add
         RetrieveData()
         Me.VisibleSettings()

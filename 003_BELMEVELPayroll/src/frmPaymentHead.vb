@@ -26,6 +26,8 @@ Partial Friend Class frmPaymentHead
 
     Private headType As Enums.ePaymentHeadType
     Private view As IPaymentHeadView
+    ''' <summary>The head being entered (made by the view, which saves it); the inputs store their values in it as they are validated.</summary>
+    Private head As PaymentHead
 
 
 #Region "Form state"
@@ -51,7 +53,7 @@ Partial Friend Class frmPaymentHead
 
     ''' <summary>The record can be saved only with a name.</summary>
     Private Function ValidateData() As Boolean
-        Return txtHeadName.Text.Trim() <> ""
+        Return ValidateChildren() AndAlso txtHeadName.Text.Trim() <> ""
     End Function
 
     ''' <summary>The New command: a blank record.</summary>
@@ -168,7 +170,9 @@ Partial Friend Class frmPaymentHead
 
 #Region "Code for Empty  Data"
     Private Sub EmptyFill()
-
+        head = CType(view.CreatePaymentHeads(), PaymentHead)
+        head.HeadType = headType
+        head.PrintInPaySlip = True
     End Sub
 #End Region
 
@@ -180,7 +184,7 @@ Partial Friend Class frmPaymentHead
     ''' <remarks></remarks>
     Private Function SaveData() As Boolean
         View.Save()
-
+        Return True
     End Function
 
     Private Function SaveAsData(ByVal newName As String) As Boolean
@@ -202,7 +206,10 @@ Partial Friend Class frmPaymentHead
     ''' The picklists are built before the category text is read, and that text becomes the category
     ''' later restored by CancelEntry.
     ''' </summary>
-    Private Sub frmPaymentHead_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub frmPaymentHead_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        view = New PaymentHeadsView
+        EmptyFill()
+        Me.Text = If(headType = Enums.ePaymentHeadType.Allowance, "Allowance", "Deduction")
         Me.Status = FormStatus.Add
         Landevel.UI.BuildPicklists(Me)
         currentCategory = cmbUnderView.Text
@@ -220,44 +227,44 @@ Partial Friend Class frmPaymentHead
 
     End Sub
 
-    Private Sub txtHeadName_Validating(ByVal eventSender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
-
+    Private Sub txtHeadName_Validating(ByVal eventSender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtHeadName.Validating
+        head.Name = txtHeadName.Text.Trim()
     End Sub
 
-    Private Sub txtPrintName_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs)
-
+    Private Sub txtPrintName_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles txtPrintName.Validating
+        head.PrintName = txtPrintName.Text.Trim()
     End Sub
 
-    Private Sub txtAbbr_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
-
+    Private Sub txtAbbr_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtAbbr.Validating
+        head.Abbreviation = txtAbbr.Text.Trim()
     End Sub
 
-    Private Sub chkBlocked_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
-
+    Private Sub chkBlocked_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles chkBlocked.Validating
+        head.IsBlocked = chkBlocked.Checked
     End Sub
 
-    Private Sub ChkEsic_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
-
+    Private Sub ChkEsic_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ChkEsic.Validating
+        head.AffectsESIC = ChkEsic.Checked
     End Sub
 
-    Private Sub ChkPf_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
-
+    Private Sub ChkPf_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ChkPf.Validating
+        head.AffectsPF = ChkPf.Checked
     End Sub
 
-    Private Sub chkPrintable_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
-
+    Private Sub chkPrintable_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles chkPrintable.Validating
+        head.PrintInPaySlip = chkPrintable.Checked
     End Sub
 
-    Private Sub chkUseForGratuity_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
-
+    Private Sub chkUseForGratuity_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles chkUseForGratuity.Validating
+        head.UseForGratuity = chkUseForGratuity.Checked
     End Sub
 
-    Private Sub cmbSign_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
-
+    Private Sub cmbSign_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cmbSign.Validating
+        head.TaxSign = CType(Math.Max(cmbSign.SelectedIndex, 0), Enums.eTaxSign)
     End Sub
 
-    Private Sub txtTax_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
-
+    Private Sub txtTax_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtTax.Validating
+        head.Tax = CDec(Val(txtTax.Text))
     End Sub
 
 #Region "IMultiUserSecurity"

@@ -31,6 +31,8 @@ Public Class frmPayrollGalleryNew
         ' Add any initialization after the InitializeComponent() call.
         mParentForm = mdi
         Me.MdiParent = mParentForm
+        ' The payroll screens' lookup lists show the rows of the company's own tables.
+        Landevel.UI.XpLookUpComboBox.InternalDataSource = Function(table) PayrollQuery.Table("SELECT * FROM " & CStr(table))
 
     End Sub
 
@@ -54,7 +56,7 @@ Public Class frmPayrollGalleryNew
     ''' A nonzero count is added to the caption. For example, "Leave" with count 3 shows "Leave
     ''' (3)". A DBNull count leaves the default display value.
     ''' </summary>
-    Private Sub tListMain_GetNodeDisplayValue(ByVal sender As Object, ByVal e As DevExpress.XtraTreeList.GetNodeDisplayValueEventArgs)
+    Private Sub tListMain_GetNodeDisplayValue(ByVal sender As Object, ByVal e As DevExpress.XtraTreeList.GetNodeDisplayValueEventArgs) Handles tListMain.GetNodeDisplayValue
         Dim node As DevExpress.XtraTreeList.Nodes.TreeListNode
         node = e.Node
         If Not (node.GetValue("CountValues") Is System.DBNull.Value) Then
@@ -69,6 +71,20 @@ Public Class frmPayrollGalleryNew
     Private Sub tListMain_TreeListMenuItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraTreeList.TreeListMenuItemClickEventArgs)
     End Sub
 
+    ''' <summary>A double click or Enter opens the focused entry; Backspace goes back to the main list.</summary>
+    Private Sub tListMain_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tListMain.DoubleClick
+        OpenItem(tListMain.FocusedNode)
+    End Sub
+
+    Private Sub tListMain_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tListMain.KeyDown
+        Select Case e.KeyCode
+            Case Keys.Enter
+                OpenItem(tListMain.FocusedNode)
+            Case Keys.Back
+                LoadItems()
+        End Select
+    End Sub
+
 #End Region
 
 #Region " Functions & Methods "
@@ -80,7 +96,85 @@ Public Class frmPayrollGalleryNew
         End Try
     End Sub
 
+    ''' <summary>
+    ''' An entry's ID (its second value) names what it opens: the Masters and Pay Slips entries list
+    ''' their own entries, any other ID the payroll window it is the window ID of.
+    ''' </summary>
+    Private Sub OpenItem(ByVal node As DevExpress.XtraTreeList.Nodes.TreeListNode)
+        If node Is Nothing Then Return
+        Dim id As String = CStr(node.GetValue(1))
+        Select Case id
+            Case "mnuPayrollMasters"
+                LoadMasterItems()
+            Case "mnuPayrollSetup"
+                LoadPaySlipItems()
+            Case Else
+                Dim f As Form = CreateWindow(id)
+                If f Is Nothing Then Return
+                f.MdiParent = mParentForm
+                f.Show()
+        End Select
+    End Sub
+
+    ''' <summary>The payroll window of window ID id (the IDs the gallery's entries carry); Nothing for another ID.</summary>
+    Private Function CreateWindow(ByVal id As String) As Form
+        Select Case id
+            Case BELMEVEL.WID.Payroll.Masters.EmployeeMaster : Return New frmEmployeeMaster
+            Case BELMEVEL.WID.Payroll.Masters.DesignationMaster : Return New frmDesignationMaster
+            Case BELMEVEL.WID.Payroll.Masters.CategoryMaster : Return New frmPayRollCategoryMaster
+            Case BELMEVEL.WID.Payroll.Masters.PaymentHeadAllowance : Return New frmPaymentHead(Enums.ePaymentHeadType.Allowance)
+            Case BELMEVEL.WID.Payroll.Masters.PaymentHeadDeduction : Return New frmPaymentHead(Enums.ePaymentHeadType.Deduction)
+            Case BELMEVEL.WID.Payroll.Others.PaymentHeadDetailsAllowance : Return New frmFormulaDetails(Enums.ePaymentHeadType.Allowance)
+            Case BELMEVEL.WID.Payroll.Others.PaymentHeadDetailsDeductions : Return New frmFormulaDetails(Enums.ePaymentHeadType.Deduction)
+            Case "FRMLEAVE" : Return New frmLeave
+            Case "FRMLOANMASTER" : Return New frmLoanMaster
+            Case "FRMLOCATIONMASTER" : Return New frmLocationMaster
+            Case Payroll.WindowID.EmplyeeLoan : Return New frmEmpLoan
+            Case BELMEVEL.WID.Payroll.Masters.WeeklyOff : Return New frmWeeklyOff
+            Case BELMEVEL.WID.Payroll.Masters.HolidayMaster : Return New frmHolidayCalender
+            Case BELMEVEL.WID.Payroll.Others.MonthlyAttendance : Return New frmMonthlyAttendanceNew
+            Case BELMEVEL.WID.Payroll.Others.DateWiseAttendance : Return New frmAttendanceDateWise
+            Case BELMEVEL.WID.Payroll.Others.EmployeeWiseAttendance : Return New frmAttendanceEmployeeWise
+            Case BELMEVEL.WID.Payroll.Others.ProductionUnitsRegister : Return New frmProductionUnitsRegister
+            Case "FRMIMPORTFROMEXCEL" : Return New frmImportFromExcel
+            Case "FRMLEGENDS" : Return New frmLegends
+            Case "FRMLISTOFEMPLOYEES" : Return New frmListOfEmployees
+            Case "FRMPAYMENTSTATUS" : Return New frmPaymentStatus
+            Case "FRMPAYROLLFEATURES" : Return New frmPayrollFeatures
+            Case BELMEVEL.WID.Payroll.Reports.PaySheet : Return New BaseGridReports(New rptPaySheet)
+            Case BELMEVEL.WID.Payroll.Others.PaySlipTest : Return New BaseGridReports(New rptPaySlip)
+            Case BELMEVEL.WID.Payroll.Reports.LoanRepayment : Return New BaseGridReports(New rptEmployeeLoanDetails)
+            Case BELMEVEL.WID.Payroll.Reports.VisaExpiry : Return New BaseGridReports(New VisaExpiryReport With {.Options = New ParamExpatReports With {.ReportCaption = "Visa Expiry Report", .ShowAllEmployees = True}})
+            Case BELMEVEL.WID.Payroll.Reports.Masters : Return New BaseMasterReports
+        End Select
+        Return Nothing
+    End Function
+
+    ''' <summary>The payroll masters (entries under mnuPayrollMasters), shaped as LoadItems.</summary>
     Private Sub LoadMasterItems()
+        Dim cmd As IDbCommand = GetCommand()
+        Dim dr As IDataReader
+        Dim nodeI As DevExpress.XtraTreeList.Nodes.TreeListNode
+
+        Try
+            tListMain.Nodes.Clear()
+            Call ConnectToDatabase()
+
+            cmd.CommandText = "SELECT fldID, fldText, fldFeature FROM tblRightsMenus WHERE fldParentMenu = 'mnuPayrollMasters' ORDER BY fldText"
+
+            dr = cmd.ExecuteReader
+            Do While dr.Read
+                nodeI = tListMain.AppendNode(New Object() {"  " & dr(1).ToString & "   ", CStr(dr(0)), Nothing}, Nothing)
+                nodeI.Tag = dr(2).ToString
+                nodeI.SetValue("CountValues", GetCount(dr(2).ToString, ""))
+            Loop
+            dr.Close()
+
+        Finally
+            DisposeObjects(cmd, dr)
+            CloseConnection()
+            If tListMain.Nodes.Count > 0 Then tListMain.SetFocusedNode(tListMain.Nodes(0))
+        End Try
     End Sub
 
     ''' <summary>
@@ -160,8 +254,10 @@ Public Class frmPayrollGalleryNew
         End Try
     End Sub
 
+    ''' <summary>The number of rows of table tableName (0 for an entry that counts no table).</summary>
     Private Function GetCount(ByVal tableName As String, ByVal whereClause As String) As String
-        Return 0
+        If tableName = "" Then Return 0
+        Return CStr(PayrollQuery.Scalar("SELECT COUNT(*) AS RecordCount FROM " & tableName & If(whereClause = "", "", " WHERE " & whereClause)))
     End Function
 
 #End Region

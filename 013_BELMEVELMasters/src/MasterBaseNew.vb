@@ -268,6 +268,7 @@ Public Class MasterBaseNew
     Public Overridable Sub CreateNew()
         ModeCA = eSaveModeType.Create
         IsAddMode = True
+        mPnlMaster.DataID = Nothing
         RaiseEvent EnableControls()
     End Sub
 

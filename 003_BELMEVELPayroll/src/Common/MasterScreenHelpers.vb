@@ -11,9 +11,13 @@ Namespace Global.BELMEVEL.Common
     ''' </summary>
     Public Module MasterScreenHelpers
 
-        ''' <summary>The screen's save, delete and grid reload become its base screen's (the grid and bar show them).</summary>
+        ''' <summary>The screen's save, delete and grid reload become its base screen's (the grid and bar show them); the save works on the screen's record (DMLCache.SavingRecord).</summary>
         Public Sub SetMasterMapping(ByVal form As MasterBaseNew, ByVal grid As Object, ByVal save As Func(Of Boolean), ByVal delete As Action, ByVal load As Action, ByVal bar As Object)
-            form.m_pnlMaster.SaveData = save
+            ' The save finds the record's panel and inputs in the DML cache.
+            form.m_pnlMaster.SaveData = Function()
+                                            Payroll.Cache.DMLCache.SavingRecord.Take(form)
+                                            Return save()
+                                        End Function
             form.m_pnlMaster.DeleteData = delete
             form.m_pnlMaster.LoadData = load
         End Sub

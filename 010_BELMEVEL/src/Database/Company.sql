@@ -1301,3 +1301,110 @@ CREATE VIEW tmpCancelledvch AS SELECT * FROM Vouchers WHERE IsCancelled = 1
 GO
 CREATE VIEW tmpVchType AS SELECT VoucherTypesID AS Type_ID, Name FROM VoucherTypes
 GO
+
+-- w18 (003 payroll): the payroll masters (employees and their class history, categories, departments,
+-- grades, locations, weekly offs, leave and loan types), allowance/deduction heads with their formulas
+-- and slabs, employee loans with their repayments, daily attendance (D_Attendance_Daily, written by
+-- the procedures of 003 Attendance), the payroll settings and periods, and the payroll gallery's
+-- entries (tblRightsMenus: ID the gallery opens, caption, table it counts, event, parent menu).
+CREATE TABLE EmployeeMaster (EmpID int IDENTITY(1,1) NOT NULL PRIMARY KEY, EmployeeID nvarchar(50) NULL, Title nvarchar(20) NULL, FullName nvarchar(255) NULL, CompID int NOT NULL DEFAULT 1, JoinDate datetime NULL, ConfirmDate datetime NULL, RetireDate datetime NULL, LeftDate datetime NULL, BirthDate datetime NULL, Gender int NULL, MaritalStatus int NULL, BloodGroup int NULL, WorkStatus int NULL, Payment int NULL, ModeOfPayment int NULL, CategoryID int NULL, DeptID int NULL, DesignationID int NULL, GradeID int NULL, LocationID int NULL, WeeklyOffID int NULL, HSID int NULL, IsOverTime bit NOT NULL DEFAULT 0, isActive bit NOT NULL DEFAULT 1, Address nvarchar(1000) NULL, PermanentAddress nvarchar(1000) NULL, PhoneNo nvarchar(50) NULL, EMailID nvarchar(255) NULL, NoOfChildren int NULL, BankName nvarchar(255) NULL, Branch nvarchar(255) NULL, AccountNo nvarchar(50) NULL, PANNo nvarchar(50) NULL, PTaxNo nvarchar(50) NULL, ESICNo nvarchar(50) NULL, PFNo nvarchar(50) NULL, PassportNumber nvarchar(50) NULL, CountryOfIssue nvarchar(100) NULL, PassportExpiryDate datetime NULL, VisaNumber nvarchar(50) NULL, VisaExpiryDate datetime NULL, WorkPermitNumber nvarchar(50) NULL, ContractStartDate datetime NULL, ContractExpiryDate datetime NULL, Remark nvarchar(1000) NULL)
+GO
+CREATE TABLE EmployeeClass (EmployeeClassID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(100) NULL, PayCycleID int NULL)
+GO
+CREATE TABLE EmployeeClassDetails (EmployeeClassDetailsID int IDENTITY(1,1) NOT NULL PRIMARY KEY, EmpID int NULL, EmployeeClassID int NULL, ApplyFrom datetime NULL, BasicRate decimal(18,2) NULL)
+GO
+CREATE TABLE EmpCodeChange (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, EmpID int NULL, EmpCode nvarchar(50) NULL, CompID int NULL)
+GO
+CREATE TABLE SittingArrangement (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, EmployeeID nvarchar(50) NULL, [Date] datetime NULL, IsPresent bit NULL, IsHalfDay bit NULL)
+GO
+CREATE TABLE Category (CategoryID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Category nvarchar(100) NULL)
+GO
+CREATE TABLE Department (DeptID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Department nvarchar(100) NULL)
+GO
+CREATE TABLE Grade (GradeID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Grade nvarchar(100) NULL)
+GO
+CREATE TABLE Location (LocationID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Location nvarchar(100) NULL)
+GO
+CREATE TABLE WeeklyOff (WeeklyOffID int IDENTITY(1,1) NOT NULL PRIMARY KEY, DayName nvarchar(100) NULL, Days nvarchar(100) NULL)
+GO
+CREATE TABLE LeaveMaster (LeaveID int IDENTITY(1,1) NOT NULL PRIMARY KEY, LeaveName nvarchar(100) NULL, MinimumLeave decimal(18,2) NULL, MaximumLeave decimal(18,2) NULL)
+GO
+CREATE TABLE LoanMaster (LoanID int IDENTITY(1,1) NOT NULL PRIMARY KEY, LoanName nvarchar(100) NULL)
+GO
+CREATE TABLE PaymentHeads (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(100) NULL, Abbreviation nvarchar(50) NULL, PrintName nvarchar(100) NULL, HeadType int NOT NULL DEFAULT 0, IsBlocked bit NOT NULL DEFAULT 0, PrintInPaySlip bit NOT NULL DEFAULT 1, Taxable bit NOT NULL DEFAULT 0, Tax decimal(18,2) NULL, TaxSign int NULL, AffectsESIC bit NOT NULL DEFAULT 0, AffectsPF bit NOT NULL DEFAULT 0, UseForGratuity bit NOT NULL DEFAULT 0)
+GO
+CREATE TABLE PaymentHeadFormula (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, PaymentHeadID int NOT NULL, IsBlock bit NOT NULL DEFAULT 0, FormulaStartDate datetime NULL, FormulaEndDate datetime NULL, ApplyToAll bit NOT NULL DEFAULT 1, LocationID int NULL, CategoryID int NULL, DeptID int NULL, DesignationID int NULL, GradeID int NULL, MinAmount decimal(18,2) NULL, MaxAmount decimal(18,2) NULL, RoundOff int NULL, AttendBased bit NOT NULL DEFAULT 0, FormulaType int NOT NULL DEFAULT 0, FixAmount decimal(18,2) NULL, IsPerDay bit NOT NULL DEFAULT 0, [Percent] decimal(18,4) NULL, AllowBasedOn nvarchar(255) NULL, BasicType nvarchar(50) NULL, SlabBasedOn nvarchar(255) NULL, ValueType int NULL, SlabElseAmt decimal(18,2) NULL)
+GO
+CREATE TABLE PaymentHeadSlabDetails (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, FormulaID int NOT NULL, StartAmount decimal(18,2) NULL, EndAmount decimal(18,2) NULL, Value decimal(18,2) NULL)
+GO
+CREATE TABLE EmployeeLoan (EmployeeLoanID int IDENTITY(1,1) NOT NULL PRIMARY KEY, EmployeeID int NULL, LoanID int NULL, LoanAmount decimal(18,2) NULL, NoOfInstallment int NULL, InterestRate decimal(18,4) NULL, ApplicationDate datetime NULL, SanctionDate datetime NULL, MaxCarryForwardAmount decimal(18,2) NULL, TotalAmount decimal(18,2) NULL)
+GO
+CREATE TABLE LoanRepaymentTbl (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, EmployeeLoanID int NOT NULL, InstallmentNo int NULL, RepayDate datetime NULL, Principal decimal(18,2) NULL, Interest decimal(18,2) NULL, Amount decimal(18,2) NULL, IsPaid bit NOT NULL DEFAULT 0)
+GO
+CREATE VIEW tblLoanRegister_T AS SELECT EmployeeLoanID AS LoanNo, EmployeeID AS EmpID FROM EmployeeLoan
+GO
+CREATE TABLE D_Attendance_Daily (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Dated datetime NULL, EMP_ID int NULL, RESULT decimal(18,2) NULL, LEAVE_ID int NULL, LateMark bit NULL, MARK nvarchar(10) NULL, OTHRS decimal(18,2) NULL, SLIP_HRS decimal(18,2) NULL, IS_LOCKED bit NULL, IS_PRODUCTION bit NULL, UnitId int NULL, ClassGroupDetails_Id int NULL, Midnight bit NULL)
+GO
+CREATE TABLE D_Attendance_Details (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, ParentID int NULL, D_Attendance_DailyID int NULL, MARK nvarchar(10) NULL, InTime datetime NULL, OutTime datetime NULL, IS_LOCKED bit NULL)
+GO
+CREATE VIEW AttendanceView AS SELECT EMP_ID AS EmpID, Dated, MARK, RESULT FROM D_Attendance_Daily
+GO
+-- A day's mark of an employee replaces the one stored for that day.
+CREATE PROCEDURE gen_ins_D_AttendanceDaily
+    @Dated datetime, @EMP_ID int, @RESULT decimal(18,2), @LEAVE_ID int, @LateMark bit, @MARK nvarchar(10),
+    @OTHRS decimal(18,2), @SLIP_HRS decimal(18,2), @IS_LOCKED bit, @IS_PRODUCTION bit, @UnitId int, @ClassGroupDetails_Id int
+AS
+BEGIN
+    DELETE FROM D_Attendance_Daily WHERE EMP_ID = @EMP_ID AND Dated = @Dated
+    INSERT INTO D_Attendance_Daily (Dated, EMP_ID, RESULT, LEAVE_ID, LateMark, MARK, OTHRS, SLIP_HRS, IS_LOCKED, IS_PRODUCTION, UnitId, ClassGroupDetails_Id)
+    VALUES (@Dated, @EMP_ID, @RESULT, @LEAVE_ID, @LateMark, @MARK, @OTHRS, @SLIP_HRS, @IS_LOCKED, @IS_PRODUCTION, @UnitId, @ClassGroupDetails_Id)
+END
+GO
+CREATE PROCEDURE gen_upd_D_AttendanceDaily
+    @Dated datetime, @EMP_ID int, @RESULT decimal(18,2), @LEAVE_ID int, @LateMark bit, @MARK nvarchar(10),
+    @OTHRS decimal(18,2), @SLIP_HRS decimal(18,2), @IS_LOCKED bit, @IS_PRODUCTION bit, @UnitId int, @ClassGroupDetails_Id int
+AS
+BEGIN
+    UPDATE D_Attendance_Daily SET RESULT = @RESULT, LEAVE_ID = @LEAVE_ID, LateMark = @LateMark, MARK = @MARK, OTHRS = @OTHRS, SLIP_HRS = @SLIP_HRS,
+        IS_LOCKED = @IS_LOCKED, IS_PRODUCTION = @IS_PRODUCTION, UnitId = @UnitId, ClassGroupDetails_Id = @ClassGroupDetails_Id
+    WHERE EMP_ID = @EMP_ID AND Dated = @Dated
+END
+GO
+CREATE TABLE tblPayrollFeatures (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, fldCompanyName nvarchar(255) NULL, fldDoPF nvarchar(10) NULL, fldTimeStart nvarchar(50) NULL, fldTimeFormat nvarchar(50) NULL, fldCreatedBy nvarchar(100) NULL, fldCreatedDate datetime NULL, fldModifiedBy nvarchar(100) NULL, fldModifiedDate datetime NULL)
+GO
+CREATE TABLE tbl_payroll_payrollPeriod (periodId int IDENTITY(1,1) NOT NULL PRIMARY KEY, PeriodStartDate datetime NULL, PeriodEndDate datetime NULL, finalised bit NOT NULL DEFAULT 0)
+GO
+INSERT INTO tblRightsMenus (fldID, fldText, fldFeature, fldEvent, fldParentMenu) VALUES
+('mnuPayrollMasters', 'Masters', '', 'frmPayrollFeatures', 'mnuPayroll'),
+('{A2E3F974-D653-4086-9476-6DF9DC766EC5}', 'Monthly Attendance', 'D_Attendance_Daily', 'frmPayrollFeatures', 'mnuPayroll'),
+('{0284e65e-a19a-4329-82a0-ca7eccebf0a5}', 'Date-wise Attendance', '', 'frmPayrollFeatures', 'mnuPayroll'),
+('{0a2848bc-49f9-4c5c-8d1f-6df69637ed56}', 'Employee-wise Attendance', '', 'frmPayrollFeatures', 'mnuPayroll'),
+('{e99c7cad-7018-4ab5-a52b-149e42a01577}', 'Production Units Register', '', 'frmPayrollFeatures', 'mnuPayroll'),
+('FRMIMPORTFROMEXCEL', 'Import Attendance from Excel', '', 'frmPayrollFeatures', 'mnuPayroll'),
+('FRMLEGENDS', 'Attendance Legends', '', 'frmPayrollFeatures', 'mnuPayroll'),
+('FRMLISTOFEMPLOYEES', 'List of Employees', 'EmployeeMaster', 'frmPayrollFeatures', 'mnuPayroll'),
+('FRMPAYMENTSTATUS', 'Payment Type', '', 'frmPayrollFeatures', 'mnuPayroll'),
+('FRMPAYROLLFEATURES', 'Payroll Settings', '', 'frmPayrollFeatures', 'mnuPayroll'),
+('{db227f79-3861-427d-9927-2be8faa62fd7}', 'Pay Sheet', '', 'frmPayrollFeatures', 'mnuPayroll'),
+('{3d5603c2-02d6-4b71-b8e5-0c5dc0e7f056}', 'Payment Advice', '', 'frmPayrollFeatures', 'mnuPayroll'),
+('{b66eec92-2295-40e8-9eb5-898dcbca22b8}', 'Gratuity Summary', '', 'frmPayrollFeatures', 'mnuPayroll'),
+('{e844d4cf-dc21-414f-a01d-91ee758629c9}', 'Loan Repayment Statement', 'LoanRepaymentTbl', 'frmPayrollFeatures', 'mnuPayroll'),
+('{f4f81f37-827c-4c69-a756-49b706333bd8}', 'Visa Expiry', '', 'frmPayrollFeatures', 'mnuPayroll'),
+('{56c37cdb-ff9b-4163-bf0a-2085dc89725f}', 'Master Lists', '', 'frmPayrollFeatures', 'mnuPayroll'),
+('{aba92d3e-78ce-4e91-bb25-5b34f3ba68ef}', 'Attendance Analysis', '', 'frmPayrollFeatures', 'mnuPayroll'),
+('mnuPayrollSetup', 'Pay Slips', '', 'frmPayrollFeatures', 'mnuPayroll'),
+('{50F9204E-5D85-475c-B975-D7E391BDF64C}', 'Employee', 'EmployeeMaster', 'frmPayrollMasters', 'mnuPayrollMasters'),
+('{d6200706-3af5-43f6-9c6f-963a14e2604a}', 'Designation', 'Designation', 'frmPayrollMasters', 'mnuPayrollMasters'),
+('{f1b8d561-105f-4fff-b09b-ff63d6c03bc9}', 'Category', 'Category', 'frmPayrollMasters', 'mnuPayrollMasters'),
+('{6083B6E8-EBD5-41ad-AA28-F068AF769C64}', 'Allowances', '', 'frmPayrollMasters', 'mnuPayrollMasters'),
+('{D5A31BB2-177E-4f6d-BA27-297A6086B9AE}', 'Deductions', '', 'frmPayrollMasters', 'mnuPayrollMasters'),
+('{7D536733-5EBB-439e-884E-764329542A7B}', 'Allowance Formulas', 'PaymentHeadFormula', 'frmPayrollMasters', 'mnuPayrollMasters'),
+('{1C366E83-B0BD-4830-B023-4466156B8CB0}', 'Deduction Formulas', '', 'frmPayrollMasters', 'mnuPayrollMasters'),
+('FRMLEAVE', 'Leave Types', 'LeaveMaster', 'frmPayrollMasters', 'mnuPayrollMasters'),
+('FRMLOANMASTER', 'Loan Types', 'LoanMaster', 'frmPayrollMasters', 'mnuPayrollMasters'),
+('FRMLOCATIONMASTER', 'Location', 'Location', 'frmPayrollMasters', 'mnuPayrollMasters'),
+('FRMEMPLOAN', 'Employee Loan', 'EmployeeLoan', 'frmPayrollMasters', 'mnuPayrollMasters'),
+('{65B9CC8B-DF5C-4006-8635-C0788AC03C2F}', 'Weekly Off', 'WeeklyOff', 'frmPayrollMasters', 'mnuPayrollMasters'),
+('{ec557fff-ef57-4461-a20f-1fde26e61b8a}', 'Holiday Calendar', 'HolidayMaster', 'frmPayrollMasters', 'mnuPayrollMasters'),
+('{9036BEF8-C366-4fa9-8BCF-25B64394DCBB}', 'Pay Slip', '', 'frmPaySlip', 'mnuPayrollSetup')
+GO

@@ -84,6 +84,16 @@ namespace DevExpress.XtraTreeList
         public event CustomDrawNodeCellEventHandler CustomDrawNodeCell;
         public event GetStateImageEventHandler GetStateImage;
         public event GetCustomNodeCellStyleEventHandler NodeCellStyle;
+        /// <summary>Asks for the text a node shows in its first column (raised when a value of the node changes).</summary>
+        public event System.EventHandler<GetNodeDisplayValueEventArgs> GetNodeDisplayValue;
+
+        internal void ShowNode(Nodes.TreeListNode node)
+        {
+            if (GetNodeDisplayValue == null || Columns.Count == 0) return;
+            var e = new GetNodeDisplayValueEventArgs(node, Columns[0], node.GetValue(0));
+            GetNodeDisplayValue(this, e);
+            node.Text = System.Convert.ToString(e.Value);
+        }
 
         public void SetFocusedNode(Nodes.TreeListNode node) { FocusedNode = node; }
 

@@ -68,6 +68,7 @@ namespace DevExpress.XtraTreeList.Nodes
             }
             if (named == null) named = new System.Collections.Generic.Dictionary<string, object>();
             named[System.Convert.ToString(column)] = value;
+            (TreeView as TreeList)?.ShowNode(this);
         }
     }
 }
