@@ -144,7 +144,7 @@ Friend Class frmDesignationMaster
             If desg.Save() Then
                 Me.DisplayMessage("Designation saved.")
 
-                SetTreeViewIndex(desg.Pk, desg.AcNameUnder.Pk)
+                SetTreeViewIndex(desg.Pk, If(desg.AcNameUnder Is Nothing, 0, desg.AcNameUnder.Pk))
 
             Else
                 Return False

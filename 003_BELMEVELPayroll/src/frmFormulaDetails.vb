@@ -269,6 +269,8 @@ Friend Class frmFormulaDetails
 #Region " - Save Related -"
 
     Private Function SaveData() As Boolean
+        ' A head typed (or stepped to) in the list without being chosen is the one of that name.
+        If cmbUnderView.SelectedIndex < 0 Then cmbUnderView.SelectedIndex = cmbUnderView.FindStringExact(cmbUnderView.Text)
         If cmbUnderView.SelectedValue Is Nothing Then Return False
         If Not SaveFormula(CInt(cmbUnderView.SelectedValue), dtFormulaStartDate.Value.Date, If(dtFormulaEndDate.Checked, dtFormulaEndDate.Value.Date, Date.MinValue)) Then Return False
         FillGrid()

@@ -53,7 +53,9 @@ namespace DevExpress.XtraBars
             Control host = Manager.HostFor(DockStyle);
             if (strip == null)
             {
-                strip = new MenuStrip { Name = BarName, Text = Text, Dock = System.Windows.Forms.DockStyle.Fill };
+                // A bar stays on its own form: Windows Forms would merge an MDI child's menu strip into the
+                // main window's (DevExpress bars do not), and Mono fails reverting that merge.
+                strip = new MenuStrip { Name = BarName, Text = Text, Dock = System.Windows.Forms.DockStyle.Fill, AllowMerge = false };
                 if (!BarAppearance.Normal.BackColor.IsEmpty) strip.BackColor = BarAppearance.Normal.BackColor;
                 if (host == Manager.Form) strip.Dock = System.Windows.Forms.DockStyle.Top;
                 host.Controls.Add(strip);
