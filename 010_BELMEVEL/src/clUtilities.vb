@@ -233,7 +233,9 @@ Friend Class WindowFactory
     ''' </summary>
     ''' <remarks></remarks>
     Friend Shared Sub ShowAboutBox()
-        MessageBox.Show(CCaptionTPlusPlus & vbCrLf & "Version " & Application.ProductVersion, "About " & CCaptionTPlusPlus, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Using about As New UI.ProductInfoForm
+            about.ShowDialog()
+        End Using
     End Sub
 
     Friend Shared Sub ShowTransferClosingBalancesWizard()
@@ -242,8 +244,14 @@ Friend Class WindowFactory
     Friend Shared Sub ShowPickATask()
     End Sub
 
+    ''' <summary>Opens the security profiles of the open company when the user may display them.</summary>
     Friend Shared Function ShowSecutiryProfiles() As Boolean
-        Return CanOpen(WID.Others.SecurityProfiles)
+        If Not CanOpen(WID.Others.SecurityProfiles) Then Return False
+        Dim company As CompanyAccount = TryCast(If(BELMEVELInstance Is Nothing, Nothing, BELMEVELInstance.Company), CompanyAccount)
+        If company Is Nothing Then Return False
+        Dim f As New UI.frmSecurityProfiles(company) With {.MdiParent = UI.MDIMain.DefInstance}
+        f.Show()
+        Return True
     End Function
 
     ''' <summary>
@@ -266,12 +274,19 @@ Friend Class WindowFactory
             If dlg.ShowDialog() <> DialogResult.OK Then Return False
         End Using
         CloseWindows()
+        BackupCompany()
+        Return True
+    End Function
+
+    ''' <summary>Backs the company database up into the backup location and notes when.</summary>
+    Friend Shared Sub BackupCompany()
         Using helper As New SQLExpressHelper, cn As New System.Data.SqlClient.SqlConnection(SqlClientConnectionString(GetDatabase()))
             helper.Connect(cn)
             helper.Backup(GetDatabase(), gocustompreferences.AutoBackupLocation)
         End Using
-        Return True
-    End Function
+        Dim settings As New BackupSettings
+        settings.LastBackupDate = Now
+    End Sub
 
     Friend Shared Sub ShowTaskBasedHomePage()
     End Sub
@@ -287,12 +302,15 @@ Friend Class WindowFactory
         CanOpen(WID.Others.Configuration)
     End Sub
 
-    ''' <summary>Tells the user that their rights do not let them use the option.</summary>
-    Friend Shared Sub AccessDenied()
+    ''' <summary>
+    ''' Tells the user that their rights do not let them use the option; True when an
+    ''' administrator's password then gives the permission (Request Rights).
+    ''' </summary>
+    Friend Shared Function AccessDenied() As Boolean
         Using dlg As New UI.DlgAccessDenied
-            dlg.ShowDialog()
+            Return dlg.ShowDialog() = DialogResult.OK
         End Using
-    End Sub
+    End Function
 
     ''' <summary>
     ''' True when the open company's security lets the user display the window with that ID;
@@ -301,8 +319,7 @@ Friend Class WindowFactory
     Private Shared Function CanOpen(ByVal windowID As String) As Boolean
         Dim company As ICompanyAccount = If(BELMEVELInstance Is Nothing, Nothing, BELMEVELInstance.Company)
         If company Is Nothing OrElse company.GetSecurity(windowID).AllowDisplay Then Return True
-        AccessDenied()
-        Return False
+        Return AccessDenied()
     End Function
 
 End Class
@@ -327,16 +344,22 @@ Friend Class BackupSettings
 
     Public Sub New()
         MyBase.New(ConfigFile("BackupSettings"))
+        ConfigName = "BackupSettings"
+        AddDefault("BackupInterval", 1)
     End Sub
 
     Public Property LastBackupDate() As DateTime
         Get
+            Dim value As Object = sSetting("LastBackupDate")
+            Return If(value Is Nothing, DateTime.MinValue, DateTime.Parse(CStr(value), Globalization.CultureInfo.InvariantCulture))
         End Get
         Set(ByVal Value As DateTime)
+            sSetting("LastBackupDate") = Value.ToString("s")
         End Set
     End Property
 
     Public Function WasBackupTaken() As Boolean
+        Return LastBackupDate > DateTime.MinValue
     End Function
 
     Public Property BackupLocation() As String
@@ -362,15 +385,20 @@ Friend Class BackupSettings
 
     Public Property AutoBackup() As Boolean
         Get
+            Return String.Equals(CStr(sSetting("AutoBackup")), "True", StringComparison.OrdinalIgnoreCase)
         End Get
         Set(ByVal Value As Boolean)
+            sSetting("AutoBackup") = Value.ToString()
         End Set
     End Property
 
+    ''' <summary>The days between two automatic backups.</summary>
     Public Property BackupInterval() As Integer
         Get
+            Return CInt(sSetting("BackupInterval"))
         End Get
         Set(ByVal Value As Integer)
+            sSetting("BackupInterval") = Value
         End Set
     End Property
 
@@ -516,6 +544,11 @@ Module modEventHandlers
     ''' takes the split parameters.
     ''' </summary>
     Public Function Navigate(ByVal sURL As String) As Object
+        ' command?param&param
+        If String.IsNullOrEmpty(sURL) Then Return Nothing
+        Dim i As Integer = sURL.IndexOf("?"c)
+        If i < 0 Then Return Navigate(sURL, New String() {""})
+        Return Navigate(sURL.Substring(0, i), sURL.Substring(i + 1).Split("&"c))
     End Function
 
     ''' <summary>
@@ -525,16 +558,83 @@ Module modEventHandlers
     Private Function OpenCommand(ByRef shouldReturn As Boolean) As Object
     End Function
 
+    ''' <summary>Backs up the open company, or the one Open Company opens.</summary>
     Private Sub BackupCommand()
+        If GetDatabase() = "" Then gCompany.Database = CompanyDatabaseName(DefaultMDBPath)
+        If GetDatabase() = "" Then
+            MessageBox.Show("There is no company to back up.", CCaptionTPlusPlus, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        ElseIf WindowFactory.ShowBackupWindow() Then
+            MessageBox.Show("The company " & GetDatabase() & " was backed up to " & gocustompreferences.AutoBackupLocation & ".", CCaptionTPlusPlus, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End If
     End Sub
 
+    ''' <summary>
+    ''' Restores a backup (SQLExpressHelper.Backup names it "database - date.bak") into its company
+    ''' database, which becomes the company Open Company opens.
+    ''' </summary>
     Private Sub RestoreCommand()
+        Using dlg As New OpenFileDialog With {.Title = "Restore Backup", .Filter = "Backup files (*.bak)|*.bak|All files (*.*)|*.*", .InitialDirectory = gocustompreferences.AutoBackupLocation}
+            If dlg.ShowDialog() <> DialogResult.OK Then Exit Sub
+            Dim name As String = System.Text.RegularExpressions.Regex.Replace(System.IO.Path.GetFileNameWithoutExtension(dlg.FileName), " - \d*$", "")
+            Using helper As New SQLExpressHelper
+                helper.Connect(New System.Data.SqlClient.SqlConnection(SqlClientConnectionString("master")))
+                helper.Restore(dlg.FileName, name)
+            End Using
+            DefaultMDBPath = name
+            MessageBox.Show("The company " & name & " was restored from " & dlg.FileName & ".", CCaptionTPlusPlus, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End Using
     End Sub
 
+    ''' <summary>Starts the import bridge (BELMEVEL.Bridge.exe beside the program).</summary>
     Private Sub ImportCommand()
+        Process.Start(New ProcessStartInfo(System.IO.Path.Combine(Application.StartupPath, "BELMEVEL.Bridge.exe")) With {.UseShellExecute = False})
     End Sub
 
+    ''' <summary>
+    ''' company?sample opens the sample company, made the first time by the setup assistant's own
+    ''' steps; company?attach attaches a database file to the server and company?detach detaches
+    ''' the company Open Company opens. A company attached or made becomes the one Open Company
+    ''' opens.
+    ''' </summary>
     Private Function CompanyCommand(ByVal sParams() As String, ByRef shouldReturn As Boolean) As Object
+        Select Case sParams(0).ToLowerInvariant()
+            Case "sample"
+                Const SampleDatabase As String = "Sample_Company"
+                Using cn As New System.Data.SqlClient.SqlConnection(SqlClientConnectionString("master")), cmd As New System.Data.SqlClient.SqlCommand("SELECT COUNT(*) FROM master..sysdatabases WHERE name = @name", cn)
+                    cmd.Parameters.AddWithValue("@name", SampleDatabase)
+                    cn.Open()
+                    If CInt(cmd.ExecuteScalar()) = 0 Then
+                        Using wizard As New UI.Wizard.SetupAssistant(New FeaturesType With {.Name = "Sample Company", .FinancialYearFrom = gFromDate, .FinancialYearTo = gToDate, .BooksBeginningFrom = gFromDate}, Nothing, Nothing, Nothing, Nothing)
+                            If Not wizard.CreateNewCompany() Then Return Nothing
+                            wizard.PostCreateTasks()
+                        End Using
+                    End If
+                End Using
+                DefaultMDBPath = SampleDatabase
+                Call New ScreenItem With {.Handler = "MDIMain", .Type = GetType(UI.MDIMain)}.CloseEx()
+            Case "attach"
+                Using dlg As New OpenFileDialog With {.Title = "Attach Database", .Filter = "Database files (*.mdf)|*.mdf|All files (*.*)|*.*"}
+                    If dlg.ShowDialog() <> DialogResult.OK Then Return Nothing
+                    ' A database's files are name_Data.mdf and name_Log.ldf: AttachDatabase takes name.mdf.
+                    Dim file As String = System.Text.RegularExpressions.Regex.Replace(dlg.FileName, "_Data\.mdf$", ".mdf", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+                    Dim name As String = System.IO.Path.GetFileNameWithoutExtension(file)
+                    Using helper As New SQLExpressHelper
+                        helper.AttachDatabase(name, file)
+                    End Using
+                    DefaultMDBPath = name
+                    MessageBox.Show("The company database " & name & " was attached.", CCaptionTPlusPlus, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                End Using
+            Case "detach"
+                Dim name As String = CompanyDatabaseName(DefaultMDBPath)
+                If name = "" OrElse MessageBox.Show("Detach the company database " & name & " from the server?", CCaptionTPlusPlus, MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then Return Nothing
+                Dim folder As String
+                Using helper As New SQLExpressHelper
+                    folder = helper.DetachDatabase(name)
+                End Using
+                DefaultMDBPath = ""
+                MessageBox.Show("The company database " & name & " was detached; its files stay in " & folder & ".", CCaptionTPlusPlus, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End Select
+        Return Nothing
     End Function
 
     Private Function ReportsCommand(ByVal sURL As String, ByRef shouldReturn As Boolean) As Object
@@ -544,6 +644,14 @@ Module modEventHandlers
     End Sub
 
     Private Function Navigate(ByVal sURL As String, ByVal sParams() As String) As Object
+        Dim shouldReturn As Boolean
+        Select Case sURL.ToLowerInvariant()
+            Case "backup" : BackupCommand()
+            Case "restore" : RestoreCommand()
+            Case "import" : ImportCommand()
+            Case "company" : Return CompanyCommand(sParams, shouldReturn)
+        End Select
+        Return Nothing
     End Function
 
 End Module
