@@ -87,25 +87,28 @@ Partial Public Class Ledger
 
     Public Property AffectsStock() As Boolean Implements ILedger.AffectsStock
         Get
-
+            Return CBool(GetColumnValue("AffectsStock", False))
         End Get
         Set(ByVal Value As Boolean)
-          End Set
+            SetColumnValue("AffectsStock", Value)
+        End Set
     End Property
 
     Public Property BankDetails() As String Implements ILedger.BankDetails
         Get
-
+            Return CStr(GetColumnValue("BankDetails", ""))
         End Get
         Set(ByVal Value As String)
+            SetColumnValue("BankDetails", Value)
         End Set
     End Property
 
     Public Property BillCreditPeriod() As Integer Implements ILedger.BillCreditPeriod
         Get
-
+            Return CInt(GetColumnValue("BillCreditPeriod", 0))
         End Get
         Set(ByVal Value As Integer)
+            SetColumnValue("BillCreditPeriod", Value)
         End Set
     End Property
 
@@ -115,17 +118,19 @@ Partial Public Class Ledger
     ''' </summary>
     Public Property Credit() As Boolean Implements  ILedger.Credit
         Get
-
+            Return CInt(GetColumnValue("BalanceType", 0)) = 1
         End Get
         Set(ByVal Value As Boolean)
+            SetColumnValue("BalanceType", If(Value, 1, 0))
         End Set
     End Property
 
     Public Property CreditLimit() As Decimal Implements ILedger.CreditLimit
         Get
-
+            Return CDec(GetColumnValue("CreditLimit", 0D))
         End Get
         Set(ByVal value As Decimal)
+            SetColumnValue("CreditLimit", value)
         End Set
     End Property
 
@@ -139,9 +144,10 @@ Partial Public Class Ledger
 
     Public Property DepreciationRate() As Decimal Implements ILedger.DepreciationRate
         Get
-
+            Return CDec(GetColumnValue("DepreciationRate", 0D))
         End Get
         Set(ByVal value As Decimal)
+            SetColumnValue("DepreciationRate", value)
         End Set
     End Property
 
@@ -170,9 +176,10 @@ Partial Public Class Ledger
 
     Public Property IncomeTaxNumber() As String Implements ILedger.IncomeTaxNumber
         Get
-
+            Return CStr(GetColumnValue("IncomeTaxNumber", ""))
         End Get
         Set(ByVal Value As String)
+            SetColumnValue("IncomeTaxNumber", Value)
         End Set
     End Property
 
@@ -186,9 +193,10 @@ Partial Public Class Ledger
 
     Public Property IsBillwiseOn() As Boolean Implements ILedger.IsBillwiseOn
         Get
-
+            Return CBool(GetColumnValue("IsBillwiseOn", False))
         End Get
         Set(ByVal Value As Boolean)
+            SetColumnValue("IsBillwiseOn", Value)
         End Set
     End Property
 
@@ -202,9 +210,10 @@ Partial Public Class Ledger
 
     Public Property IsCostCentresOn() As Boolean Implements ILedger.IsCostCentresOn
         Get
-
+            Return CBool(GetColumnValue("IsCostCentresOn", False))
         End Get
         Set(ByVal Value As Boolean)
+            SetColumnValue("IsCostCentresOn", Value)
         End Set
     End Property
 
@@ -270,9 +279,10 @@ Partial Public Class Ledger
 
     Public Property Narration() As String Implements ILedger.Narration
         Get
-
+            Return CStr(GetColumnValue("Narration", ""))
         End Get
         Set(ByVal Value As String)
+            SetColumnValue("Narration", Value)
         End Set
     End Property
 
@@ -282,9 +292,10 @@ Partial Public Class Ledger
     ''' </summary>
     Public Property OpBalance() As Decimal Implements ILedger.OpBalance
         Get
-
+            Return CDec(GetColumnValue("OpeningBalance", 0D))
         End Get
         Set(ByVal Value As Decimal)
+            SetColumnValue("OpeningBalance", Value)
         End Set
     End Property
 
@@ -376,9 +387,10 @@ Partial Public Class Ledger
 
     Public Property SalesTaxNumber() As String Implements ILedger.SalesTaxNumber
         Get
-
+            Return CStr(GetColumnValue("SalesTaxNumber", ""))
         End Get
         Set(ByVal Value As String)
+            SetColumnValue("SalesTaxNumber", Value)
         End Set
     End Property
 

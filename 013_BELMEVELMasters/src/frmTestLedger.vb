@@ -264,6 +264,7 @@ Partial Public Class frmTestLedger
         ' Naming Temporary Pass till combo boxes are changing indexe
         ledger.Name = "Ledger"
         txtName.Text = ""
+        ShowLedgerValues(ledger)
 
         FillCalcMethodCombo()
         setCalcutationDetails()
@@ -296,6 +297,8 @@ Partial Public Class frmTestLedger
         'intio the set
         SetObjectAndGetDRCR(ledger, mName, PositionIndex, 0)
         cmbUnderView.Text = mName
+        ' No saved ledger is picked while a new one is entered.
+        cmbUnderView.SelectedIndex = -1
         'to read the id and dr and cr
         gId = RDo.Ledger.ID
 
@@ -844,7 +847,25 @@ Partial Public Class frmTestLedger
         End If
         ledger.Name = txtName.Text
         If cmbGroups.SelectedValue IsNot Nothing Then ledger.ParentID = CInt(cmbGroups.SelectedValue)
+        ledger.OpBalance = CDec(Val(txtOpBal.Text))
+        ledger.Credit = cmbDrCr.Text = "Cr"
+        ledger.CreditLimit = CDec(Val(txtCreditLimit.Text))
+        ledger.BillCreditPeriod = CInt(Val(txtDefCreditPeriod.Text))
+        ledger.IsBillwiseOn = chkMaintainBal.Checked
+        ledger.IsCostCentresOn = chkCostCentres.Checked
+        ledger.AffectsStock = chkInventoryVal.Checked
+        ledger.Narration = txtMailNotes.Text
+        ledger.IncomeTaxNumber = txtIncomeTaxNo.Text
+        ledger.SalesTaxNumber = txtSalesTaxNo.Text
+        ledger.BankDetails = txtAcNo.Text
+        ledger.DepreciationRate = CDec(Val(txtDepreciation.Text))
         ledger.Save()
+        ' The ledger's aliases are the names typed in the alias list.
+        Dim db As New DBMisc()
+        db.ExecSQLQuery("DELETE FROM AliasLedger WHERE LedgerID = @p0", ledger.ID)
+        For Each aliasName As String In grdAlias.Aliases
+            db.ExecSQLQuery("INSERT INTO AliasLedger (LedgerID, Name) VALUES (@p0, @p1)", ledger.ID, aliasName)
+        Next
         LastSavedRecordID = ledger.ID
         ClearError(txtName)
         AttachFormEvents = False
@@ -854,6 +875,26 @@ Partial Public Class frmTestLedger
         Return True
     End Function
 
+
+    ''' <summary>Shows the ledger's values (opening balance, credit limit, options, numbers, notes, aliases).</summary>
+    Private Sub ShowLedgerValues(ByVal oLedger As ILedger)
+        txtOpBal.Text = If(oLedger.OpBalance = 0, "", oLedger.OpBalance.ToString("0.##"))
+        cmbDrCr.SelectedIndex = If(oLedger.Credit, 1, 0)
+        txtCreditLimit.Text = If(oLedger.CreditLimit = 0, "", oLedger.CreditLimit.ToString("0.##"))
+        txtDefCreditPeriod.Text = If(oLedger.BillCreditPeriod = 0, "", CStr(oLedger.BillCreditPeriod))
+        chkMaintainBal.Checked = oLedger.IsBillwiseOn
+        chkCostCentres.Checked = oLedger.IsCostCentresOn
+        chkInventoryVal.Checked = oLedger.AffectsStock
+        txtMailNotes.Text = oLedger.Narration
+        txtIncomeTaxNo.Text = oLedger.IncomeTaxNumber
+        txtSalesTaxNo.Text = oLedger.SalesTaxNumber
+        txtAcNo.Text = oLedger.BankDetails
+        txtDepreciation.Text = If(oLedger.DepreciationRate = 0, "", oLedger.DepreciationRate.ToString("0.##"))
+        grdAlias.Rows.Clear()
+        For Each r As DataRow In New DBMisc().GetDataTableSQL("SELECT Name FROM AliasLedger WHERE LedgerID = @p0 ORDER BY ID", oLedger.ID).Rows
+            grdAlias.Rows.Add(r("Name"))
+        Next
+    End Sub
 
     Private Sub setStateOfActivateInterestCalculation()
 
@@ -959,6 +1000,7 @@ Partial Public Class frmTestLedger
         SetObjectAndGetDRCR(ledger, mName, cmbUnderView.SelectedIndex, If(rows.Length = 0, 0, mLedgerDataTable.Rows.IndexOf(rows(0))))
         txtName.Text = ledger.Name
         cmbGroups.SelectedValue = ledger.ParentID
+        ShowLedgerValues(ledger)
         ModeCA = eSaveModeType.Alter
         IsAddMode = False
     End Sub

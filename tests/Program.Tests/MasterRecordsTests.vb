@@ -249,4 +249,52 @@ Public Class MasterRecordsTests
                      Assert.Equal(before, count())
                  End Sub)
     End Sub
+
+    ''' <summary>The ledger's values besides its name are stored and shown again when it is picked in the list.</summary>
+    <Fact>
+    Public Sub LedgerScreenKeepsItsBalanceCreditLimitOptionsAndAliases()
+        OnMaster(WID.Masters.Accounts.Ledger,
+                 Sub(f)
+                     PressYes(f, Keys.Alt Or Keys.C)
+                     CType(Field(f, "txtName"), Control).Text = "Kiran Stores"
+                     CType(Field(f, "txtOpBal"), Control).Text = "2500"
+                     CType(Field(f, "cmbDrCr"), ComboBox).SelectedIndex = 1
+                     CType(Field(f, "txtCreditLimit"), Control).Text = "40000"
+                     CType(Field(f, "chkMaintainBal"), CheckBox).Checked = True
+                     CType(Field(f, "txtSalesTaxNo"), Control).Text = "ST-77"
+                     CType(Field(f, "grdAlias"), DataGridView).Rows.Add("Kiran")
+                     PressYes(f, Keys.Control Or Keys.A)
+                     Dim row As DataRow = db.Query("HomeCo", "SELECT ID, OpeningBalance, BalanceType, CreditLimit, IsBillwiseOn, SalesTaxNumber FROM LEDGER WHERE Name = 'Kiran Stores'").Rows.Cast(Of DataRow)().Single()
+                     Assert.Equal({2500D, 1D, 40000D}, {CDec(row("OpeningBalance")), CDec(row("BalanceType")), CDec(row("CreditLimit"))})
+                     Assert.True(CBool(row("IsBillwiseOn")))
+                     Assert.Equal("ST-77", row("SalesTaxNumber"))
+                     Assert.Equal("Kiran", db.Query("HomeCo", "SELECT Name FROM AliasLedger WHERE LedgerID = " & CInt(row("ID"))).Rows(0)(0))
+
+                     PressYes(f, Keys.Alt Or Keys.C)
+                     Assert.Equal("", CType(Field(f, "txtCreditLimit"), Control).Text)
+                     CType(Field(f, "cmbUnderView"), ComboBox).SelectedValue = CInt(row("ID"))
+                     Assert.Equal("40000", CType(Field(f, "txtCreditLimit"), Control).Text)
+                     Assert.Equal("Cr", CType(Field(f, "cmbDrCr"), ComboBox).Text)
+                     Assert.Equal(1, CType(Field(f, "grdAlias"), BELMEVEL.Masters.AliasGridView).Aliases.Count)
+                 End Sub)
+    End Sub
+
+    ''' <summary>The credit limits list every ledger; limits and due days typed are stored on the ledgers and taken off by Alt+D.</summary>
+    <Fact>
+    Public Sub CreditLimitsAreSetOnTheLedgersAndTakenOff()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Limit Traders')")
+        Dim limit As Func(Of Object) = Function() db.Query("HomeCo", "SELECT CreditLimit FROM LEDGER WHERE Name = 'Limit Traders'").Rows(0)(0)
+        OnMaster(WID.Masters.Accounts.CreditLimit,
+                 Sub(f)
+                     Assert.Equal("Credit Limits", f.Text)
+                     Dim grd As GridExtensions.DataEntryGrid = CType(Field(f, "grd"), GridExtensions.DataEntryGrid)
+                     Dim r As Integer = Enumerable.Range(2, grd.RowCount - 1).Single(Function(i) grd(i, 2).Text = "Limit Traders")
+                     grd(r, 3).Text = "15000"
+                     grd(r, 4).Text = "30"
+                     PressYes(f, Keys.Control Or Keys.A)
+                     Assert.Equal(15000D, CDec(limit()))
+                     PressYes(f, Keys.Alt Or Keys.D)
+                     Assert.True(IsDBNull(limit()))
+                 End Sub)
+    End Sub
 End Class

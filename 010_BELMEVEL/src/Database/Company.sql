@@ -1544,3 +1544,24 @@ INSERT INTO VoucherTypes (VoucherTypesID, VoucherTypesAbbr, Name) VALUES
  (24, 'Jrnl', 'TDS Journal'), (25, 'Pymt', 'TDS Payment'), (26, 'Stk Jrnl', 'Manufacturing Journal')
 SET IDENTITY_INSERT VoucherTypes OFF
 GO
+-- w12: a ledger's credit limit and due days (013 frmCreditLimit, Ledger.CreditLimit/BillCreditPeriod) and the
+-- other values of the ledger screen its entity keeps (Ledger: bill-wise, cost centres, inventory values
+-- affected, tax numbers, bank account).
+ALTER TABLE LEDGER ADD CreditLimit decimal(18,4) NULL
+GO
+ALTER TABLE LEDGER ADD BillCreditPeriod int NULL
+GO
+ALTER TABLE LEDGER ADD IsBillwiseOn bit NULL
+GO
+ALTER TABLE LEDGER ADD IsCostCentresOn bit NULL
+GO
+ALTER TABLE LEDGER ADD AffectsStock bit NULL
+GO
+ALTER TABLE LEDGER ADD IncomeTaxNumber nvarchar(50) NULL
+GO
+ALTER TABLE LEDGER ADD SalesTaxNumber nvarchar(50) NULL
+GO
+ALTER TABLE LEDGER ADD VATTINNumber nvarchar(50) NULL
+GO
+ALTER TABLE LEDGER ADD BankDetails nvarchar(100) NULL
+GO
