@@ -51,6 +51,7 @@ Public Class MasterFactory
             Case WID.Masters.Accounts.Project : Return GetType(frmProjects)
             Case WID.Masters.Accounts.ProjectStatus : Return GetType(frmProjectStatus)
             Case WID.Masters.Accounts.CustomerLedger : Return GetType(frmCustomerLedger)
+            Case WID.Masters.Accounts.Address : Return GetType(frmAddress)
             Case WID.Masters.Inventory.StockItems, WID.Masters.MultiMode.Inventory.StockItem : Return GetType(frmStkItem)
             Case WID.Masters.Inventory.PriceList : Return GetType(frmPriceList)
             Case WID.Masters.Inventory.ReorderLevels : Return GetType(frmReorderLevel)

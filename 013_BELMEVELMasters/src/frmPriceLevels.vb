@@ -63,11 +63,26 @@ Public Class frmPriceLevels
         Next
     End Sub
 
-    ''' <summary>Adds the names typed in the grid that are no price level yet.</summary>
+    ''' <summary>
+    ''' The grid's rows of saved price levels rename them (their price lists follow) or, emptied,
+    ''' delete them; the names typed on the other rows that are no price level yet are added.
+    ''' </summary>
     Private Sub InternalSave()
         grd.SaveGrid()
+        Dim saved As Integer = dtPriceLevelList.Rows.Count
+        Dim db As New DBMisc
         For r As Integer = 1 To grd.RowCount
             Dim name As String = grd(r, 1).Text.Trim
+            If r <= saved Then
+                Dim level As DataRow = dtPriceLevelList.Rows(r - 1)
+                If name = "" Then
+                    db.ExecSQLQuery("DELETE FROM PriceList WHERE ID = @p0", level("ID"))
+                ElseIf name <> CStr(level("Name")) Then
+                    db.ExecSQLQuery("UPDATE PriceList SET Name = @p0 WHERE ID = @p1", name, level("ID"))
+                    db.ExecSQLQuery("UPDATE Price_List SET Name = @p0 WHERE Name = @p1", name, level("Name"))
+                End If
+                Continue For
+            End If
             If name = "" OrElse dtPriceLevelList.Select("Name = '" & name.Replace("'", "''") & "'").Length > 0 Then Continue For
             Call New DBMisc().ExecSQLQuery("INSERT INTO PriceList (Name) VALUES (@p0)", name)
             dtPriceLevelList.Rows.Add(DBNull.Value, name)

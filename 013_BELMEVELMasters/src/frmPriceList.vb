@@ -114,7 +114,8 @@ Partial Friend Class frmPriceList
     ''' raised the event.
     ''' </summary>
     Private Sub grd_ValidateCell(ByRef rowIndex As Integer, ByRef colIndex As Integer, _
-            ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean)
+            ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean) Handles grd.ValidateCell
+        Cancel = ValidateGrid(rowIndex, colIndex, value)
     End Sub
 
 
@@ -218,12 +219,15 @@ Partial Friend Class frmPriceList
         Save = False
         If cmbPriceLevel.Text.Trim = "" Then cmbPriceLevel.Focus() : Exit Function
         grd.SaveGrid()
+        For r As Integer = iStartRow To grd.RowCount
+            If ValidateGrid(r, ECOL.Discount, grd(r, ECOL.Discount).Text) Then Exit Function
+        Next
         Dim db As New DBMisc
         Dim applFrom As Object = If(DTP_ApplFrom.Value = Nothing, CObj(DBNull.Value), CObj(DTP_ApplFrom.Value))
         Dim listID As Integer = CInt(db.ExecuteQueryReturnField("INSERT INTO Price_List (Name, ApplicableFrom, Date_Modified) VALUES (@p0, @p1, @p2); SELECT SCOPE_IDENTITY()", cmbPriceLevel.Text.Trim, applFrom, Date.Now))
         For r As Integer = iStartRow To grd.RowCount
             If Not IsNumeric(grd(r, ECOL.Rate).Text) OrElse Not IsNumeric(grd(r, ECOL.ItemID).Text) Then Continue For
-            db.ExecSQLQuery("INSERT INTO Price_List_Item (Price_List_ID, Item_ID, Description, Unit_Price) VALUES (@p0, @p1, @p2, @p3)", listID, CInt(grd(r, ECOL.ItemID).Text), grd(r, ECOL.ItemName).Text, CDec(grd(r, ECOL.Rate).Text))
+            db.ExecSQLQuery("INSERT INTO Price_List_Item (Price_List_ID, Item_ID, Description, Unit_Price, Discount) VALUES (@p0, @p1, @p2, @p3, @p4)", listID, CInt(grd(r, ECOL.ItemID).Text), grd(r, ECOL.ItemName).Text, CDec(grd(r, ECOL.Rate).Text), CDec(Val(grd(r, ECOL.Discount).Text)))
         Next
         ID = listID
         LastSavedRecordID = listID
@@ -339,6 +343,11 @@ Partial Friend Class frmPriceList
     ''' dRow and dCol are ByRef, so the caller sees any row or column this function moves to.
     ''' </summary>
     Private Function ValidateGrid(ByRef dRow As Integer, ByRef dCol As Integer, ByVal Value As String) As Boolean
+        ' A discount is a percentage: from 0 to 100.
+        If dCol = ECOL.Discount AndAlso Value.Trim <> "" AndAlso (Not IsNumeric(Value) OrElse Val(Value) < 0 OrElse Val(Value) > 100) Then
+            grd.Notify("", "The discount must be a percentage from 0 to 100.", dRow, dCol)
+            Return True
+        End If
         Return False
     End Function
 

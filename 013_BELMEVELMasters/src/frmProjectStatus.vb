@@ -28,6 +28,8 @@ Partial Public Class frmProjectStatus
     Private Sub frmProjectStatus_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         ' The statuses are edited in the grid: it is bound to their table, which InternalSave saves.
         GridControl1.Connect(DAL.primeData.GetAllProjectStatusDS().Tables("ProjectStatus"), "ID")
+        ' A new status is typed on a new last row.
+        GridControl1.AddNewRow()
     End Sub
 
 
@@ -54,6 +56,8 @@ Partial Public Class frmProjectStatus
         ' Grid edits are saved first. A new status object is created only when that save succeeds.
         If InternalSave() = True Then
             projectStatus = DAL.primeData.CreateProjectStatus
+            GridControl1.AddNewRow()
+            GridControl1.CurrentCell.MoveTo(GridControl1.RowCount, 1)
         End If
     End Sub
 
@@ -65,11 +69,23 @@ Partial Public Class frmProjectStatus
             If GridControl1.dtTable Is Nothing Then Return True
             ' Grid edits are pushed to the table before HasChanges is checked.
             GridControl1.UpdateData()
-            If GridControl1.dtTable.GetChanges() Is Nothing Then
+            Dim dt As DataTable = CType(Me.GridControl1.dtTable, DataTable)
+            ' A new row left blank is no status; a status needs a name.
+            For Each r As DataRow In dt.Select("", "", DataViewRowState.Added)
+                If Convert.ToString(r("Status")).Trim() = "" Then dt.Rows.Remove(r)
+            Next
+            If dt.Select("Status IS NULL OR Status = ''").Length > 0 Then
+                ShowRequiredFieldErrorBalloon(GridControl1)
+                Return False
+            End If
+            ClearError(GridControl1)
+            If dt.GetChanges() Is Nothing Then
                 Return True
             Else
-                ' The whole table is passed in one call, only when it has changes.
-                DAL.primeData.SaveProjectStatus(CType(Me.GridControl1.dtTable, DataTable))
+                ' The whole table is passed in one call, only when it has changes; the grid then
+                ' shows the statuses as stored (with their keys).
+                DAL.primeData.SaveProjectStatus(dt)
+                GridControl1.Connect(DAL.primeData.GetAllProjectStatusDS().Tables("ProjectStatus"), "ID")
                 Return True
             End If
         Catch ex As Exception
@@ -93,8 +109,14 @@ Partial Public Class frmProjectStatus
     End Sub
 
 
+    ''' <summary>Deletes the status of the grid's current row.</summary>
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
-
+        Dim dt As DataTable = CType(GridControl1.dtTable, DataTable)
+        Dim r As Integer = GridControl1.CurrentCell.RowIndex
+        If dt Is Nothing OrElse r < 1 OrElse r > dt.Rows.Count OrElse dt.Rows(r - 1).RowState = DataRowState.Added Then Return
+        dt.Rows(r - 1).Delete()
+        DAL.primeData.SaveProjectStatus(dt)
+        GridControl1.Connect(DAL.primeData.GetAllProjectStatusDS().Tables("ProjectStatus"), "ID")
     End Sub
     Public Function GetWindowID() As String Implements IWindowID.GetWindowID
         Return Nothing

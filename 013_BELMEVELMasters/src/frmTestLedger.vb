@@ -296,9 +296,12 @@ Partial Public Class frmTestLedger
 
         'intio the set
         SetObjectAndGetDRCR(ledger, mName, PositionIndex, 0)
+        ' No saved ledger is picked (nor loaded) while a new one is entered.
+        Dim attached As Boolean = AttachFormEvents
+        AttachFormEvents = False
         cmbUnderView.Text = mName
-        ' No saved ledger is picked while a new one is entered.
         cmbUnderView.SelectedIndex = -1
+        AttachFormEvents = attached
         'to read the id and dr and cr
         gId = RDo.Ledger.ID
 

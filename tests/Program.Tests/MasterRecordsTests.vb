@@ -297,4 +297,81 @@ Public Class MasterRecordsTests
                      Assert.True(IsDBNull(limit()))
                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub CustomerLedgerScreenCreatesAltersDeletesAndRefusesAnEmptyName()
+        CreateAlterDeleteRefuse(WID.Masters.Accounts.CustomerLedger, "txtName", "LEDGER", "ID",
+                                fill:=Sub(f) CType(Field(f, "txtCity"), Control).Text = "Nagpur")
+        Assert.Equal("Nagpur", db.Query("HomeCo", "SELECT a.City FROM LedgerAddressDetail a, LEDGER l WHERE a.LedgerID = l.ID AND l.Name = 'frmCustomerLedger One Mk2'").Rows.Cast(Of DataRow)().Single()(0))
+    End Sub
+
+    ''' <summary>Statuses are typed on the grid's new last row (Alt+C adds one), altered in place and deleted on their row.</summary>
+    <Fact>
+    Public Sub ProjectStatusScreenCreatesAltersDeletesAndRefusesAnEmptyStatus()
+        Dim idOf As Func(Of String, DataRowCollection) = Function(n) db.Query("HomeCo", "SELECT ID FROM ProjectStatus WHERE Status = '" & n & "'").Rows
+        OnMaster(WID.Masters.Accounts.ProjectStatus,
+                 Sub(f)
+                     Dim grid As GridExtensions.DataEntryGrid = CType(Field(f, "GridControl1"), GridExtensions.DataEntryGrid)
+                     Dim rowOf As Func(Of String, Integer) = Function(n) Enumerable.Range(1, grid.RowCount).Single(Function(r) grid(r, 1).Text = n)
+                     grid(grid.RowCount, 1).CellValue = "Waiting One"
+                     PressYes(f, Keys.Control Or Keys.A)
+                     Dim id As Object = idOf("Waiting One").Cast(Of DataRow)().Single()(0)
+                     grid(rowOf("Waiting One"), 1).CellValue = "Waiting One Mk2"
+                     PressYes(f, Keys.Control Or Keys.A)
+                     Assert.Equal(id, idOf("Waiting One Mk2").Cast(Of DataRow)().Single()(0))
+
+                     PressYes(f, Keys.Alt Or Keys.C)
+                     Assert.Equal("", grid(grid.RowCount, 1).Text)
+                     grid(grid.RowCount, 1).CellValue = "Waiting Two"
+                     PressYes(f, Keys.Control Or Keys.A)
+                     Assert.Equal(1, idOf("Waiting Two").Count)
+                     grid.CurrentCell.MoveTo(rowOf("Waiting Two"), 1)
+                     PressYes(f, Keys.Alt Or Keys.D)
+                     Assert.Equal(0, idOf("Waiting Two").Count)
+
+                     grid(rowOf("Waiting One Mk2"), 1).CellValue = ""
+                     PressYes(f, Keys.Control Or Keys.A)
+                     Assert.Equal(1, idOf("Waiting One Mk2").Count)
+                 End Sub)
+    End Sub
+
+    ''' <summary>The rates of exchange list the currencies for the day; a day's selling and buying rates are saved, shown again and deleted.</summary>
+    <Fact>
+    Public Sub RatesOfExchangeSaveShowAndDeleteADaysRates()
+        db.Execute("HomeCo", "INSERT INTO tblCurrency (Currency_Name, sCurrencyName, sCurrencyCode) VALUES ('SGD', 'Singapore Dollar', 'SGD')")
+        Dim currencyID As Integer = CInt(db.Query("HomeCo", "SELECT Currency_ID FROM tblCurrency WHERE Currency_Name = 'SGD'").Rows(0)(0))
+        db.ExecuteWith("HomeCo", "INSERT INTO StandardExchangeRate (CurrencyID, ExchangeDate, MultiplyRate) VALUES (@p0, '2026-01-01', 60)", currencyID)
+        OnMaster(WID.Masters.Accounts.RateOfExchange,
+                 Sub(f)
+                     Dim grd As GridExtensions.DataEntryGrid = CType(Field(f, "grd"), GridExtensions.DataEntryGrid)
+                     Dim rowOf As Func(Of Integer) = Function() Enumerable.Range(3, grd.RowCount - 2).Single(Function(r) grd(r, 2).Text.StartsWith("SGD"))
+                     Assert.Equal(60.0, CDbl(grd(rowOf(), 3).Text))
+                     grd(rowOf(), 7).Text = "63.5"
+                     PressYes(f, Keys.Control Or Keys.A)
+                     Assert.Equal(63.5, CDbl(db.Query("HomeCo", "SELECT MultiplyRate FROM BuyingExchangeRate WHERE CurrencyID = " & currencyID).Rows.Cast(Of DataRow)().Single()(0)))
+                     f.GetType().GetMethod("FillExchangeRatesNew", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {Date.Today})
+                     Assert.Equal(63.5, CDbl(grd(rowOf(), 7).Text))
+                     PressYes(f, Keys.Alt Or Keys.D)
+                     Assert.Equal(0, db.Query("HomeCo", "SELECT MultiplyRate FROM BuyingExchangeRate WHERE CurrencyID = " & currencyID).Rows.Count)
+                 End Sub)
+    End Sub
+
+    ''' <summary>Price levels typed in the grid are added, renamed in place or, emptied, deleted.</summary>
+    <Fact>
+    Public Sub PriceLevelsAreAddedRenamedAndDeleted()
+        Dim named As Func(Of String, Integer) = Function(n) db.Query("HomeCo", "SELECT ID FROM PriceList WHERE Name = '" & n & "'").Rows.Count
+        For Each edit As Action(Of GridExtensions.DataEntryGrid) In New Action(Of GridExtensions.DataEntryGrid)() {
+                Sub(g) g(Enumerable.Range(1, g.RowCount).First(Function(r) g(r, 1).Text = ""), 1).Text = "Dealer",
+                Sub(g) g(Enumerable.Range(1, g.RowCount).Single(Function(r) g(r, 1).Text = "Dealer"), 1).Text = "Dealer Plus",
+                Sub(g) g(Enumerable.Range(1, g.RowCount).Single(Function(r) g(r, 1).Text = "Dealer Plus"), 1).Text = ""}
+            OnMaster(WID.Masters.Inventory.PriceLevel,
+                     Sub(f)
+                         edit(CType(Field(f, "grd"), GridExtensions.DataEntryGrid))
+                         CType(Field(f, "ButtonOK"), Button).PerformClick()
+                     End Sub)
+            If named("Dealer Plus") = 0 AndAlso named("Dealer") = 0 Then Exit For
+            Assert.Equal(1, named("Dealer") + named("Dealer Plus"))
+        Next
+        Assert.Equal(0, named("Dealer") + named("Dealer Plus"))
+    End Sub
 End Class

@@ -1565,3 +1565,9 @@ ALTER TABLE LEDGER ADD VATTINNumber nvarchar(50) NULL
 GO
 ALTER TABLE LEDGER ADD BankDetails nvarchar(100) NULL
 GO
+-- w12: a customer's address (013 frmCustomerLedger; the fields of LedgerAddressDetail).
+ALTER TABLE LedgerAddressDetail ADD Company nvarchar(255) NULL, ContactPerson nvarchar(255) NULL, Address nvarchar(1000) NULL, City nvarchar(100) NULL, State nvarchar(100) NULL, PinCode nvarchar(20) NULL, Country nvarchar(100) NULL, BusinessPhone nvarchar(50) NULL, BusinessPhone2 nvarchar(50) NULL, MobileNo nvarchar(50) NULL, Fax nvarchar(50) NULL, EMail nvarchar(100) NULL, HomePhone nvarchar(50) NULL, HomePhone2 nvarchar(50) NULL
+GO
+-- w12: the discount (percent) of an item's rate in a price list (013 frmPriceList).
+ALTER TABLE Price_List_Item ADD Discount decimal(18,4) NULL
+GO
