@@ -73,7 +73,7 @@ Partial Class SetupAssistant
         '
         'LabelControl9
         '
-        Me.LabelControl9.Location = New System.Drawing.Point(466, 21)
+        Me.LabelControl9.Location = New System.Drawing.Point(455, 41)
         Me.LabelControl9.Name = "LabelControl9"
         Me.LabelControl9.Size = New System.Drawing.Size(25, 13)
         Me.LabelControl9.TabIndex = 18
@@ -81,7 +81,7 @@ Partial Class SetupAssistant
         '
         'LabelControl7
         '
-        Me.LabelControl7.Location = New System.Drawing.Point(381, 21)
+        Me.LabelControl7.Location = New System.Drawing.Point(420, 41)
         Me.LabelControl7.Name = "LabelControl7"
         Me.LabelControl7.Size = New System.Drawing.Size(25, 13)
         Me.LabelControl7.TabIndex = 16
@@ -89,7 +89,7 @@ Partial Class SetupAssistant
         '
         'LabelControl6
         '
-        Me.LabelControl6.Location = New System.Drawing.Point(363, 42)
+        Me.LabelControl6.Location = New System.Drawing.Point(80, 23)
         Me.LabelControl6.Name = "LabelControl6"
         Me.LabelControl6.Size = New System.Drawing.Size(146, 13)
         Me.LabelControl6.TabIndex = 15
@@ -97,7 +97,7 @@ Partial Class SetupAssistant
         '
         'LabelControl5
         '
-        Me.LabelControl5.Location = New System.Drawing.Point(363, 21)
+        Me.LabelControl5.Location = New System.Drawing.Point(301, 23)
         Me.LabelControl5.Name = "LabelControl5"
         Me.LabelControl5.Size = New System.Drawing.Size(146, 13)
         Me.LabelControl5.TabIndex = 14
@@ -105,7 +105,7 @@ Partial Class SetupAssistant
         '
         'LabelControl4
         '
-        Me.LabelControl4.Location = New System.Drawing.Point(258, 42)
+        Me.LabelControl4.Location = New System.Drawing.Point(80, 41)
         Me.LabelControl4.Name = "LabelControl4"
         Me.LabelControl4.Size = New System.Drawing.Size(88, 13)
         Me.LabelControl4.TabIndex = 13
@@ -113,7 +113,7 @@ Partial Class SetupAssistant
         '
         'LabelControl3
         '
-        Me.LabelControl3.Location = New System.Drawing.Point(78, 42)
+        Me.LabelControl3.Location = New System.Drawing.Point(278, 23)
         Me.LabelControl3.Name = "LabelControl3"
         Me.LabelControl3.Size = New System.Drawing.Size(16, 13)
         Me.LabelControl3.TabIndex = 12
@@ -121,7 +121,7 @@ Partial Class SetupAssistant
         '
         'LabelControl2
         '
-        Me.LabelControl2.Location = New System.Drawing.Point(78, 21)
+        Me.LabelControl2.Location = New System.Drawing.Point(80, 5)
         Me.LabelControl2.Name = "LabelControl2"
         Me.LabelControl2.Size = New System.Drawing.Size(276, 13)
         Me.LabelControl2.TabIndex = 11
@@ -131,7 +131,7 @@ Partial Class SetupAssistant
         '
         Me.LabelControl1.Appearance.Font = New System.Drawing.Font("Tahoma", 11.0!, System.Drawing.FontStyle.Bold)
         Me.LabelControl1.Appearance.Options.UseFont = True
-        Me.LabelControl1.Location = New System.Drawing.Point(6, 26)
+        Me.LabelControl1.Location = New System.Drawing.Point(6, 22)
         Me.LabelControl1.Name = "LabelControl1"
         Me.LabelControl1.Size = New System.Drawing.Size(68, 17)
         Me.LabelControl1.TabIndex = 2
@@ -176,7 +176,7 @@ Partial Class SetupAssistant
         Me.ButtonNext.Name = "ButtonNext"
         Me.ButtonNext.Size = New System.Drawing.Size(168, 25)
         Me.ButtonNext.TabIndex = 2
-        Me.ButtonNext.Text = "Activate Steps( Next ) >"
+        Me.ButtonNext.Text = " Next > "
         '
         'ButtonBack
         '
@@ -202,6 +202,7 @@ Partial Class SetupAssistant
         Me.lblPageTitle.Size = New System.Drawing.Size(80, 13)
         Me.lblPageTitle.TabIndex = 0
         Me.lblPageTitle.Text = "Welcome Page"
+        Me.lblPageTitle.Visible = False
         '
         'SaveFileDialog1
         '

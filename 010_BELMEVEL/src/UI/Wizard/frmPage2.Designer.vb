@@ -126,7 +126,7 @@ Partial Class frmPage2
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(81, 17)
         Me.Label7.TabIndex = 53
-        Me.Label7.Text = "*State:"
+        Me.Label7.Text = "*Country:"
         '
         'Label8
         '
@@ -478,59 +478,53 @@ Partial Class frmPage2
         'TableLayoutPanel1
         '
         resources.ApplyResources(Me.TableLayoutPanel1, "TableLayoutPanel1")
-        Me.TableLayoutPanel1.Controls.Add(Me.Label5, 1, 5)
-        Me.TableLayoutPanel1.Controls.Add(Me.Label8, 1, 6)
-        Me.TableLayoutPanel1.Controls.Add(Me.Label9, 1, 8)
-        Me.TableLayoutPanel1.Controls.Add(Me.Label1, 1, 18)
-        Me.TableLayoutPanel1.Controls.Add(Me.Label6, 1, 4)
-        Me.TableLayoutPanel1.Controls.Add(Me.Label7, 1, 3)
-        Me.TableLayoutPanel1.Controls.Add(Me.lblState, 0, 2)
-        Me.TableLayoutPanel1.Controls.Add(Me.lblPincode, 0, 11)
-        Me.TableLayoutPanel1.Controls.Add(Me.txtPincode, 0, 12)
-        Me.TableLayoutPanel1.Controls.Add(Me.AutoLabel4, 2, 1)
-        Me.TableLayoutPanel1.Controls.Add(Me.lblSTNumber, 1, 13)
-        Me.TableLayoutPanel1.Controls.Add(Me.Label2, 0, 9)
-        Me.TableLayoutPanel1.Controls.Add(Me.txtVATTINComposition, 0, 10)
-        Me.TableLayoutPanel1.Controls.Add(Me.lblVATTINComposition, 0, 8)
-        Me.TableLayoutPanel1.Controls.Add(Me.txtMailingAddress2, 0, 7)
-        Me.TableLayoutPanel1.Controls.Add(Me.Label11, 0, 5)
-        Me.TableLayoutPanel1.Controls.Add(Me.Label3, 0, 6)
-        Me.TableLayoutPanel1.Controls.Add(Me.lblCSTNo, 1, 11)
-        Me.TableLayoutPanel1.Controls.Add(Me.dtApplicableFrom, 2, 2)
         Me.TableLayoutPanel1.Controls.Add(Me.Label4, 0, 0)
-        Me.TableLayoutPanel1.Controls.Add(Me.txtCompanyName, 0, 1)
-        Me.TableLayoutPanel1.Controls.Add(Me.AutoLabel3, 1, 0)
-        Me.TableLayoutPanel1.Controls.Add(Me.cboStateCode, 0, 3)
-        Me.TableLayoutPanel1.Controls.Add(Me.cboCountry, 2, 3)
-        Me.TableLayoutPanel1.Controls.Add(Me.txtCity, 2, 4)
-        Me.TableLayoutPanel1.Controls.Add(Me.txtFax, 2, 5)
-        Me.TableLayoutPanel1.Controls.Add(Me.txtEmail, 2, 6)
-        Me.TableLayoutPanel1.Controls.Add(Me.txtITNo, 2, 8)
-        Me.TableLayoutPanel1.Controls.Add(Me.txtCSTNo, 2, 11)
-        Me.TableLayoutPanel1.Controls.Add(Me.txtVATTinNo, 2, 13)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtCompanyName, 1, 0)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label3, 0, 1)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtMailingAddress2, 1, 1)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label6, 0, 2)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtCity, 1, 2)
+        Me.TableLayoutPanel1.Controls.Add(Me.lblPincode, 0, 3)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtPincode, 1, 3)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label7, 0, 4)
+        Me.TableLayoutPanel1.Controls.Add(Me.cboCountry, 1, 4)
+        Me.TableLayoutPanel1.Controls.Add(Me.lblState, 0, 5)
+        Me.TableLayoutPanel1.Controls.Add(Me.cboStateCode, 1, 5)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label5, 0, 6)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtFax, 1, 6)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label8, 0, 7)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtEmail, 1, 7)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label9, 0, 8)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtITNo, 1, 8)
+        Me.TableLayoutPanel1.Controls.Add(Me.lblCSTNo, 0, 9)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtCSTNo, 1, 9)
+        Me.TableLayoutPanel1.Controls.Add(Me.AutoLabel3, 0, 10)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtLSTNo, 1, 10)
+        Me.TableLayoutPanel1.Controls.Add(Me.lblSTNumber, 0, 11)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtVATTinNo, 1, 11)
+        Me.TableLayoutPanel1.Controls.Add(Me.lblVATTINComposition, 0, 12)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtVATTINComposition, 1, 12)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label2, 0, 13)
+        Me.TableLayoutPanel1.Controls.Add(Me.dtApplicableFrom, 1, 13)
         Me.TableLayoutPanel1.Name = "TableLayoutPanel1"
         '
         'Label2
         '
         resources.ApplyResources(Me.Label2, "Label2")
-        Me.TableLayoutPanel1.SetColumnSpan(Me.Label2, 2)
         Me.Label2.Name = "Label2"
         '
         'txtVATTINComposition
         '
-        Me.TableLayoutPanel1.SetColumnSpan(Me.txtVATTINComposition, 2)
         resources.ApplyResources(Me.txtVATTINComposition, "txtVATTINComposition")
         Me.txtVATTINComposition.Name = "txtVATTINComposition"
         '
         'lblVATTINComposition
         '
         resources.ApplyResources(Me.lblVATTINComposition, "lblVATTINComposition")
-        Me.TableLayoutPanel1.SetColumnSpan(Me.lblVATTINComposition, 2)
         Me.lblVATTINComposition.Name = "lblVATTINComposition"
         '
         'txtMailingAddress2
         '
-        Me.TableLayoutPanel1.SetColumnSpan(Me.txtMailingAddress2, 2)
         resources.ApplyResources(Me.txtMailingAddress2, "txtMailingAddress2")
         Me.txtMailingAddress2.Name = "txtMailingAddress2"
         '

@@ -45,7 +45,7 @@ Partial Class frmPageFBT
         Me.chkFBT.Appearance.Options.UseFont = True
         Me.chkFBT.Location = New System.Drawing.Point(64, 8)
         Me.chkFBT.Name = "chkFBT"
-        Me.chkFBT.Size = New System.Drawing.Size(255, 24)
+        Me.chkFBT.Size = New System.Drawing.Size(320, 24)
         Me.chkFBT.TabIndex = 20
         Me.chkFBT.Text = "Do you want to enable FBT for your company ?"
         '

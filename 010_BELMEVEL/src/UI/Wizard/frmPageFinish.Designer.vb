@@ -51,11 +51,11 @@ Partial Class frmPageFinish
         '
         Me.Label3.LineColor = System.Drawing.Color.Black
         Me.Label3.LineVisible = True
-        Me.Label3.Location = New System.Drawing.Point(200, 296)
+        Me.Label3.Location = New System.Drawing.Point(16, 16)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(50, 16)
         Me.Label3.TabIndex = 9
-        Me.Label3.Text = "LabelControl1"
+        Me.Label3.Text = "The company is ready to be created. Choose Next to review its details, then Finish."
         '
         'frmPageFinish
         '

@@ -37,11 +37,11 @@ Partial Class frmPageSecurity
         '
         Me.Label3.Appearance.Options.UseTextOptions = True
         Me.Label3.Appearance.TextOptions.Trimming = DevExpress.Utils.Trimming.EllipsisCharacter
-        Me.Label3.Location = New System.Drawing.Point(200, 296)
+        Me.Label3.Location = New System.Drawing.Point(16, 16)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(50, 16)
         Me.Label3.TabIndex = 9
-        Me.Label3.Text = "LabelControl1"
+        Me.Label3.Text = "Do you want to protect this company with a password (security)?"
         '
         'PanelControl1
         '
@@ -60,7 +60,7 @@ Partial Class frmPageSecurity
         'RadioGroup1
         '
         Me.RadioGroup1.EditValue = "N"
-        Me.RadioGroup1.Location = New System.Drawing.Point(136, 16)
+        Me.RadioGroup1.Location = New System.Drawing.Point(16, 40)
         Me.RadioGroup1.Name = "RadioGroup1"
         '
         'RadioGroup1.Properties
@@ -73,6 +73,7 @@ Partial Class frmPageSecurity
         '
         Me.Controls.Add(Me.RadioGroup1)
         Me.Controls.Add(Me.LabelControl1)
+        Me.Controls.Add(Me.Label3)
         Me.Name = "frmPageSecurity"
         Me.Controls.SetChildIndex(Me.LabelControl1, 0)
         Me.Controls.SetChildIndex(Me.RadioGroup1, 0)

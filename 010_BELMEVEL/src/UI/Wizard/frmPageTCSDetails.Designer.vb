@@ -85,7 +85,7 @@ Partial Class frmPageTCSDetails
         '
         Me.Label5.Location = New System.Drawing.Point(24, 57)
         Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(104, 13)
+        Me.Label5.Size = New System.Drawing.Size(104, 24)
         Me.Label5.TabIndex = 6
         Me.Label5.Text = "Income Tax Circle"
         '
