@@ -205,12 +205,14 @@ Partial Public Class CompanyAccount
     Public Property TDSDetails() As ITDSType Implements ICompanyAccount.TDSDetails
         Get
             Dim OTDSDetails As ITDSType
-            ' The TDS details are loaded again on every read. Assigning a value has no effect.
+            ' The TDS details are loaded again on every read; assigning stores them, where
+            ' LoadTDSDetails reads them.
             OTDSDetails = LoadTDSDetails(Me)
 
             Return OTDSDetails
         End Get
         Set(ByVal Value As ITDSType)
+            Value.Save("CompanyConfiguration", "TDSDetails")
         End Set
     End Property
 
@@ -221,6 +223,7 @@ Partial Public Class CompanyAccount
             Return oTCSDetails
         End Get
         Set(ByVal Value As ITCSDetails)
+            Value.Save()
         End Set
     End Property
 
@@ -229,6 +232,7 @@ Partial Public Class CompanyAccount
             Return LoadServiceTaxDetails(Me)
         End Get
         Set(ByVal Value As IServiceTaxDetails)
+            Value.Save()
         End Set
     End Property
 
@@ -239,6 +243,7 @@ Partial Public Class CompanyAccount
             Return oFBTDetails
         End Get
         Set(ByVal value As IFBTDetails)
+            value.Save()
         End Set
     End Property
 

@@ -276,7 +276,15 @@ Friend Class WindowFactory
     Friend Shared Sub ShowTaskBasedHomePage()
     End Sub
 
+    ''' <summary>
+    ''' The setup assistant; altering, it opens over the open company's details, features and
+    ''' TCS, service tax and FBT settings, and Finish stores them back.
+    ''' </summary>
     Friend Shared Sub ShowSetupAssistant(Optional ByVal bAlter As Boolean = False)
+        Dim company As ICompanyAccount = BELMEVELInstance.Company
+        Using wizard As UI.Wizard.SetupAssistant = If(bAlter, New UI.Wizard.SetupAssistant(CType(company.Features, FeaturesType), CType(company.TCSDetails, TCSDetails), CType(company.ServiceTaxDetails, ServiceTaxDetails), CType(company.FBTDetails, FBTDetails), Nothing), New UI.Wizard.SetupAssistant)
+            wizard.ShowDialog()
+        End Using
     End Sub
 
     Friend Shared Sub ShowFeatures(Optional ByVal TabIndex As Integer = 0)

@@ -784,6 +784,7 @@ eh:
     End Sub
 
     Private Sub bbiCompanySettings_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiCompanySettings.ItemClick
+        WindowFactory.ShowSetupAssistant(True)
     End Sub
 
     Private Sub bbiClientSettings_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiClientSettings.ItemClick

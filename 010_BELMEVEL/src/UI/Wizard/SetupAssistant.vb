@@ -29,10 +29,12 @@ Friend Class SetupAssistant
 
     End Sub
     ''' <summary>
-    ''' The detail objects are stored before InitializeComponent runs.
+    ''' Alters the open company: the detail objects are stored before InitializeComponent runs,
+    ''' the pages show them and Finish stores them back in the company.
     ''' </summary>
     Public Sub New(ByVal f As FeaturesType, ByVal tcs As TCSDetails, ByVal serviceTax As ServiceTaxDetails, ByVal fbtdetails As FBTDetails, ByVal FiscalYearDetails As FiscalYearCollection)
         MyBase.New()
+        bCompanyAlteration = True
         FeatureSet = f
         SaveTCSDetails = tcs
         SaveSTDetails = serviceTax
@@ -53,6 +55,14 @@ Friend Class SetupAssistant
         ' Double buffering with all painting in WM_PAINT reduces flicker as pages swap.
         Me.SetStyle(ControlStyles.DoubleBuffer Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.UserPaint, True)
         Try
+            ' A new company starts from empty pages.
+            If Not bCompanyAlteration Then
+                FeatureSet = Nothing
+                SaveTCSDetails = Nothing
+                SaveSTDetails = Nothing
+                SaveFBTDetails = Nothing
+                SaveFiscalYearDetails = Nothing
+            End If
             ' disable vertical scroll bar
             Me.AutoScroll = True
             Me.HorizontalScroll.Visible = False
@@ -99,10 +109,12 @@ Friend Class SetupAssistant
 
             Return
         Else
-            ' Closing after Finish (DialogResult OK) creates the company; when that fails the
-            ' assistant stays open.
+            ' Closing after Finish (DialogResult OK) creates the company, or stores the altered
+            ' settings; when creating fails the assistant stays open.
             If Me.DialogResult = Windows.Forms.DialogResult.OK Then
-                If CreateNewCompany() Then
+                If bCompanyAlteration Then
+                    SaveCompanySettings()
+                ElseIf CreateNewCompany() Then
                     PostCreateTasks()
                 Else
                     e.Cancel = True
@@ -440,6 +452,19 @@ Friend Class SetupAssistant
 
 
 #End Region
+
+    ''' <summary>
+    ''' Stores the altered settings in the open company: its details and features, and its TCS,
+    ''' service tax and FBT details through the company's properties.
+    ''' </summary>
+    Private Sub SaveCompanySettings()
+        Dim company As ICompanyAccount = BELMEVELInstance.Company
+        SaveFeaturesDetails(CompKey(GetDatabase()), FeatureSet)
+        company.Features = FeatureSet
+        If SaveTCSDetails IsNot Nothing Then company.TCSDetails = SaveTCSDetails
+        If SaveSTDetails IsNot Nothing Then company.ServiceTaxDetails = SaveSTDetails
+        If SaveFBTDetails IsNot Nothing Then company.FBTDetails = SaveFBTDetails
+    End Sub
 
 #Region "Do Some kind Of Easy initilaization For Easy Access"
     Private Sub PostCreateTasks()

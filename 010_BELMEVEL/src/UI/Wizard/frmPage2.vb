@@ -20,6 +20,26 @@ Friend Class frmPage2
         Me.cboStateCode.Properties.ValueMember = "Code"
         Me.cboStateCode.Properties.DataSource = states.row
         Me.cboCountry.Properties.Items.AddRange([Enum].GetNames(GetType(eCountry)))
+        ' Altering a company (or coming back to this page) shows the details kept so far.
+        If FeatureSet IsNot Nothing Then
+            With FeatureSet
+                Me.txtCompanyName.Text = .Name
+                Me.txtMailingAddress2.Text = .MailingAddress
+                Me.txtCity.Text = .City
+                Me.txtPincode.Text = .Pincode
+                Me.txtTelephone.Text = .Telephone
+                Me.txtFax.Text = .Fax
+                Me.txtEmail.Text = .Email
+                Me.txtITNo.Text = .ITNumber
+                Me.txtCSTNo.Text = .ISSTNumber
+                Me.txtLSTNo.Text = .LSTNumber
+                Me.cboCountry.Text = .Country.ToString()
+                Me.chkUseIndianVAT.Checked = .UseIndianVAT
+                Me.txtVATTinNo.Text = .VATTinNumber
+                If .VATApplicableFrom <> Nothing Then Me.dtApplicableFrom.DateTime = .VATApplicableFrom
+                Me.cboStateCode.EditValue = .StateCode
+            End With
+        End If
         ' Any other language keeps the designer's English labels and layout.
         If StringLiteralEditor.Instance.GetString(StringElements.Language).Equals("Spanish") Then
             Me.Label4.Text = "Nombre de las empresa:"

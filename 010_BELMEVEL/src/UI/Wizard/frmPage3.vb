@@ -130,6 +130,14 @@ Partial Friend Class frmPage3 : Inherits BaseSAPage : Implements IWizardPage
     Public Function PreviousPage() As String Implements IWizardPage.PreviousPage
     End Function
 
+    Private Sub frmPage3_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Altering a company (or coming back to this page) shows the periods kept so far.
+        If FeatureSet Is Nothing OrElse FeatureSet.BooksBeginningFrom = Nothing Then Return
+        dtBooks.DateTime = FeatureSet.BooksBeginningFrom
+        dtFinancialEndDate.DateTime = FeatureSet.FinancialYearTo
+        chkMultiPeriod.Checked = FeatureSet.UseFiscalYear
+    End Sub
+
     Public Sub OnActivate() Implements IWizardPage.OnActivate
         Wizard.frmWizard.BackColor = Color.FromArgb(255, 255, 247)
         ' The integer flag converts to Boolean, so any nonzero value checks the box. The change

@@ -36,7 +36,31 @@ Namespace UI.Wizard
         End Function
 
         Private Sub frmPage4_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-
+            ' Altering a company (or coming back to this page) shows the excise details kept so far.
+            If FeatureSet Is Nothing Then Return
+            With FeatureSet
+                CheckBox1.Checked = .EnableExcise
+                TextBoxCodeNo.Text = .ExciseCode
+                TextBoxCRegNo.Text = .ExciseCRegNo
+                TextBoxRange.Text = .ExciseRange
+                TextBoxRangeName.Text = .ExciseRangeName
+                TextBoxRangeAddress.Text = .ExciseRangeAddress
+                TextBoxDivision.Text = .ExciseDivision
+                TextBoxDivisionName.Text = .ExciseDivisionName
+                TextBoxDivisionAddress.Text = .ExciseDivisionAddress
+                TextBoxCommissionerate.Text = .ExciseCommissionerate
+                TextBoxCommissionerateCode.Text = .ExciseCommissionerateCode
+                TextBoxCommissionerateAddress.Text = .ExciseCommissionerateAddress
+                TextBoxBankName.Text = .ExciseBankName
+                TextBoxBranch.Text = .ExciseBranch
+                TextBoxBranchCode.Text = .ExciseBranchCode
+                TextBoxBranchState.Text = .ExciseState
+                CheckBox2.Checked = .EnableExciseManufacturing
+                TextBoxPLANo.Text = .ExcisePLANo
+                If .ExciseApplicableLimit <> 0 Then TextBoxExciseApplLimit.Text = CStr(.ExciseApplicableLimit)
+                TextBoxAuthorisedSign.Text = .ExciseAuthorisedSign
+                TextBoxSignInitials.Text = .ExciseSignInitials
+            End With
 
         End Sub
 

@@ -25,7 +25,15 @@ Friend Class frmPageFBT
     End Function
 
     Private Sub frmPageFBT_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
+        ' Altering a company (or coming back to this page) shows the FBT details kept so far.
+        If FeatureSet IsNot Nothing Then chkFBT.Checked = FeatureSet.EnableFBT
+        If SaveFBTDetails Is Nothing Then Return
+        With SaveFBTDetails
+            cboAssesseeType.SelectedIndex = .AssesseeTypeID - 1
+            cboAssesseeCategory.SelectedIndex = .AssesseeCategoryID - 1
+            chkIsSurchargeApplicable.Checked = .IsPurchaseApplicable
+            txtTaxNumber.Text = .PanIncomeTaxNumber
+        End With
     End Sub
 
     Public Overrides Function ValidatePage() As Boolean

@@ -41,7 +41,17 @@ Friend Class frmPageTCSDetails
 #End Region
 
 
-    Private Sub frmPageTCSDetails_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub frmPageTCSDetails_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        ' Altering a company (or coming back to this page) shows the TCS details kept so far.
+        If FeatureSet IsNot Nothing Then chkTCS.Checked = FeatureSet.IsTCSApplicable
+        If SaveTCSDetails Is Nothing Then Return
+        With SaveTCSDetails
+            txtTaxAssessmentNumber.Text = .TaxAssessmentNumber
+            txtIncomeTaxCircle.Text = .IncomeTaxCircle
+            cboCollectorType.Text = .CollectorType
+            txtPerson.Text = .NameOfPerson
+            txtDesignation.Text = .Designation
+        End With
     End Sub
 
     ''' <summary>

@@ -14,7 +14,28 @@ Namespace UI.Wizard
             Return FeatureSet
         End Function
 
+        ''' <summary>
+        ''' The service-tax details: the central excise registration of the excise page (its
+        ''' registration number, assessee code, range, division, commissionerate and bank), when
+        ''' that registration is used.
+        ''' </summary>
         Friend Function serviceTax() As ServiceTaxDetails
+            If FeatureSet IsNot Nothing AndAlso FeatureSet.EnableExcise Then
+                If SaveSTDetails Is Nothing Then SaveSTDetails = New ServiceTaxDetails
+                With SaveSTDetails
+                    .RegistrationNo = FeatureSet.ExciseCRegNo
+                    .AssessableCode = FeatureSet.ExciseCode
+                    .RangeCode = FeatureSet.ExciseRange
+                    .RangeName = FeatureSet.ExciseRangeName
+                    .DivisionCode = FeatureSet.ExciseDivision
+                    .DivisionName = FeatureSet.ExciseDivisionName
+                    .CommissionarateCode = FeatureSet.ExciseCommissionerateCode
+                    .CommissionarateName = FeatureSet.ExciseCommissionerate
+                    .BankCode = FeatureSet.ExciseBranchCode
+                    .BankName = FeatureSet.ExciseBankName
+                    .BankAddress = FeatureSet.ExciseBranch
+                End With
+            End If
             Return SaveSTDetails
         End Function
 
