@@ -108,6 +108,8 @@ Partial Public Class MDIMain
     ''' Tasks added are Messages, Email, BackUp etc.
     ''' </remarks>
     Friend Sub LoadScheduledTasks()
+        AddHandler BELMEVEL.Events.ShowReminder, AddressOf HandleReminder
+        AddHandler BELMEVEL.Events.BackUp, AddressOf HandleBackUp
         With Me.tmr
             .Interval = 60000
             .Enabled = True
@@ -281,6 +283,8 @@ Partial Public Class MDIMain
                     e.Cancel = True
                 Else
                     e.Cancel = Not BELMEVELMessageBox.Show(cregisteruserSave, CCaptionConfirm, jkmessageboxbuttons.YesNo, jkMessageBoxIcon.Question)
+                    'The company closes only once the user has said Yes
+                    If Not e.Cancel AndAlso Me Is DefInstance Then BackupData(e)
                 End If
             End If
         Catch ex As Exception
@@ -345,6 +349,9 @@ Partial Public Class MDIMain
                 mPer = enumPermission.Granted
             End If
             BELMEVEL.UI.Resources.IsHomePageBlocked = False
+            ' The side bar holds the help task pane.
+            bbiTaskPaneHelp.Checked = True
+            WinForm.OpenHelpTaskPane(True)
             LoadImagesForControls()
             LoadCustomizations()
             InitBottomBar()
@@ -445,9 +452,7 @@ Partial Public Class MDIMain
     End Sub
     Private Sub MDIMain_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
-        If Me Is DefInstance Then
-            BackupData(e)
-        Else
+        If Me IsNot DefInstance Then
             Dim r As Boolean = BELMEVELMessageBox.Show(CWarnConfirmExit, CCaptionWarning, jkmessageboxbuttons.YesNo, jkMessageBoxIcon.Question)
             e.Cancel = r = False
         End If
@@ -455,6 +460,11 @@ Partial Public Class MDIMain
 
     Private Sub BackupData(ByVal e As System.ComponentModel.CancelEventArgs)
         Try
+            If e Is Nothing Then
+                'Automatic backup: the company stays open
+                WindowFactory.BackupCompany()
+                Exit Sub
+            End If
             'Closing the Database
             Call BELMEVELLib_Tasks.FinalizingDb()
         Catch ex As Exception
@@ -529,12 +539,17 @@ Partial Public Class MDIMain
         Return False
     End Function
 
+    ''' <summary>A backup task's time has come (raised on the task thread): the company is backed up.</summary>
     Private Sub HandleBackUp(ByVal sender As BELMEVEL.Task)
+        BeginInvoke(New MethodInvoker(Sub() BackupData(Nothing)))
     End Sub
 
     Private Sub HandleEmails(ByVal sender As BELMEVEL.Task)
     End Sub
+    ''' <summary>A reminder's time has come (raised on the task thread): it is shown over the main window.</summary>
     Private Sub HandleReminder(ByVal sender As BELMEVEL.Task, ByVal Trigger As BELMEVEL.DSTasks.TriggersRow)
+        Dim text As String = sender.Row.TaskName & If(sender.Row.IsCommentNull, "", vbCrLf & sender.Row.Comment)
+        BeginInvoke(New MethodInvoker(Sub() MessageBox.Show(Me, text, "Reminder", MessageBoxButtons.OK, MessageBoxIcon.Information)))
     End Sub
 
     Private Sub HandleNotify(ByVal sender As BELMEVEL.Task, ByVal Trigger As BELMEVEL.DSTasks.TriggersRow)
@@ -633,9 +648,17 @@ eh:
         'File->Exit
         Close()
     End Sub
+    ''' <summary>File > New: the company closes and the setup assistant makes a new one, which then opens.</summary>
     Private Sub mnuNew_Click(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiNew.ItemClick
+        StartUpWizard.NextScreen = New ScreenItem With {.Handler = "frmNMTaskWiz", .Type = GetType(frmNMTaskWiz)}
+        Close()
+        If Not IsDisposed Then StartUpWizard.NextScreen = Nothing
     End Sub
+    ''' <summary>File > Open: the company closes and the start screen opens another.</summary>
     Private Sub mnuOpen_Click(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiOpen.ItemClick
+        StartUpWizard.NextScreen = New ScreenItem With {.Handler = "frmPickATask", .Type = GetType(frmPickATask)}
+        Close()
+        If Not IsDisposed Then StartUpWizard.NextScreen = Nothing
     End Sub
     Private Sub mnuClose_Click(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiClose.ItemClick
         If Not Me.ActiveMdiChild Is Nothing Then CType(Me.ActiveMdiChild, Form).Close()
@@ -665,7 +688,9 @@ eh:
 #Region "Form Closed"
     Private Sub MDIMain_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
         On Error GoTo eh
-
+        RemoveHandler BELMEVEL.Events.ShowReminder, AddressOf HandleReminder
+        RemoveHandler BELMEVEL.Events.BackUp, AddressOf HandleBackUp
+        Call ShutdownVS()
         Exit Sub
 eh:
         Call DisplayException(Err)
@@ -694,8 +719,9 @@ eh:
     Private Sub mnuTaskPane_Activate(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiTaskPane.ItemClick
         If Me.bbiTaskPane.Enabled Then ToggleTaskPane(True)
     End Sub
+    ''' <summary>Shows the side bar with its task pane while View > Task Pane is checked.</summary>
     Friend Sub ToggleTaskPane(ByVal show As Boolean)
-
+        ControlBar1.Visible = show AndAlso bbiTaskPane.Checked
     End Sub
     Private Sub MenuItem3_BeforePopup(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
 
@@ -729,6 +755,7 @@ eh:
 
     Private Sub BELMEVELApplication_OnAboutForm(ByVal source As Object, ByVal e As System.EventArgs)
         If Application.OpenForms.Item(CForm_ProductInfoForm) Is Nothing Then
+            WindowFactory.ShowAboutBox()
         Else
             Application.OpenForms.Item(CForm_ProductInfoForm).Activate()
         End If
@@ -836,21 +863,23 @@ eh:
 
     End Sub
 
+    ''' <summary>True when automatic backup is on and its interval (days) has passed since the last backup.</summary>
     Private Function HasToAutoBackup() As Boolean
-        HasToAutoBackup = False
+        Dim settings As New BackupSettings
+        HasToAutoBackup = settings.AutoBackup AndAlso Now >= settings.LastBackupDate.AddDays(settings.BackupInterval)
     End Function
 
-    Private Sub BCIMaster_CheckedChanged(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BCIMaster_CheckedChanged(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bciMaster.ItemClick
         BELMEVEL.UI.MasterForm.DefInstance.ShowMultipleWindow = Me.bciMaster.Checked
 
     End Sub
 
-    Private Sub bciTransactions_CheckedChanged(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub bciTransactions_CheckedChanged(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bciTransactions.ItemClick
         BELMEVEL.UI.TransactionForm.DefInstance.ShowMultipleWindow = Me.bciTransactions.Checked
 
     End Sub
 
-    Private Sub bciReports_CheckedChanged(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub bciReports_CheckedChanged(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bciReports.ItemClick
         ReportForm.DefInstance.ShowMultipleWindow = Me.bciReports.Checked
     End Sub
 #End Region
@@ -1009,12 +1038,14 @@ eh:
         WindowFactory.ShowSecutiryProfiles()
     End Sub
 
-    ''' <summary>Shows the help window with that caption beside the screens.</summary>
-    Private Sub ShowHelp(ByVal caption As String)
+    ''' <summary>Shows the help window on the topic of that title (the first topic when none has it).</summary>
+    Friend Sub ShowHelp(ByVal caption As String)
         Dim hf As HelpForm = CType(IsFormOpen(GetType(HelpForm), True), HelpForm)
         If hf Is Nothing Then
             hf = New HelpForm(caption) With {.MdiParent = Me}
             hf.Show()
+        Else
+            hf.ShowTopic(caption)
         End If
     End Sub
 
@@ -1094,9 +1125,30 @@ eh:
         OpenAURLInBrowser(MContactUsPage)
     End Sub
 
-    ''' <summary>Lists the installed report plug-ins.</summary>
+    ''' <summary>The menu of the installed report plug-ins.</summary>
+    Private ReadOnly mnuPluginReports As New ContextMenuStrip
+
+    ''' <summary>Lists the installed report plug-ins in a menu; the one chosen opens its report window.</summary>
     Private Sub mnuPlugins_Click(ByVal sender As Object, ByVal e As EventArgs)
-        MessageBox.Show("No report plug-ins are installed.", CCaptionTPlusPlus, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        If BELMEVELPlugins.CustomReports.Count = 0 Then
+            MessageBox.Show("No report plug-ins are installed.", CCaptionTPlusPlus, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+        mnuPluginReports.Items.Clear()
+        For Each cr As BELMEVELPlugins.CustomReport In BELMEVELPlugins.CustomReports
+            Dim plugin As BELMEVELPlugins.CustomReport = cr
+            mnuPluginReports.Items.Add(New ToolStripMenuItem(cr.Name, Nothing, Sub() ShowPluginReport(plugin)) With {.ToolTipText = cr.Description})
+        Next
+        mnuPluginReports.Show(Cursor.Position)
+    End Sub
+
+    ''' <summary>Opens the plug-in's report window in the main window once its options are set.</summary>
+    Private Sub ShowPluginReport(ByVal cr As BELMEVELPlugins.CustomReport)
+        Dim report As BELMEVEL.Reports.ICustomReport = BELMEVELPlugins.LoadReport(cr)
+        If Not report.SetOptionsBeforeDisplay() Then Exit Sub
+        Dim f As Form = report.GetReportWindow()
+        f.MdiParent = Me
+        f.Show()
     End Sub
 
     ''' <summary>Stops the main window's timers before it goes.</summary>
