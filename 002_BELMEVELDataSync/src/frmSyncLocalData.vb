@@ -32,8 +32,12 @@ Public Class frmSyncLocalData
 
         Me.Sync = Task
 
-        ' Synchronisation runs to completion before any company is closed.
+        ' Synchronisation runs to completion, under the progress window, before any company is
+        ' closed.
+        frm.Show()
+        frm.Refresh()
         Task.Run(True)
+        frm.Close()
 
         CloseAllOpenedCompanies()
 

@@ -784,10 +784,39 @@ eh:
     Private Sub bsiDataSync_Popup(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub bbiServerMode_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    ''' <summary>
+    ''' Server mode: the data-sync service registers the open company (its UID and database
+    ''' version) as open on this machine, for the clients to find.
+    ''' </summary>
+    Private Sub bbiServerMode_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiServerMode.ItemClick
+        Dim company As ICompanyAccount = BELMEVELInstance.Company
+        Try
+            Using service As New BELMEVEL.DataSync.BELMEVELLorvetiaWebService.Service
+                Dim ip As String = Landevel.IPs.GetMyIPs().First(Function(a) a.AddressType <> Landevel.IPAddressType.IPv6).ToString()
+                MessageBox.Show(service.RegisterCompanyOnServer(ip, company.Features.UID, company.DatabaseVersion) & ": " & company.Features.Name & " (" & ip & ")", "Server Mode", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End Using
+        Catch ex As Exception
+            DisplayException(ex)
+        End Try
     End Sub
 
-    Private Sub bbiClientMode_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    ''' <summary>
+    ''' Client mode: asks the data-sync service whether the open company is open on a server, and
+    ''' on which.
+    ''' </summary>
+    Private Sub bbiClientMode_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiClientMode.ItemClick
+        Dim company As ICompanyAccount = BELMEVELInstance.Company
+        Try
+            Using service As New BELMEVEL.DataSync.BELMEVELLorvetiaWebService.Service
+                If service.IsCompanyOpenOnServer(company.Features.UID, company.DatabaseVersion) Then
+                    MessageBox.Show(company.Features.Name & " is open on the server " & service.GetIPAddressOfServerHavingSpecifiedCompanyOpen(company.Features.UID, company.DatabaseVersion) & ".", "Client Mode", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Else
+                    MessageBox.Show(company.Features.Name & " is not open on any server.", "Client Mode", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                End If
+            End Using
+        Catch ex As Exception
+            DisplayException(ex)
+        End Try
     End Sub
 
     Private Sub bbiCompactRepair_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
@@ -969,7 +998,7 @@ eh:
         bsiHelp.LinksPersistInfo.Clear()
         bsiHelp.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiHelpContents, False), L(bbiContactUs, True), L(bbiCheckForUpdates, False), L(bbiDetectAndRepair, False), L(bbiAbout, True)})
         bsiDataSync.LinksPersistInfo.Clear()
-        bsiDataSync.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiOfflineSync, False)})
+        bsiDataSync.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiServerMode, False), L(bbiClientMode, False), L(bbiOfflineSync, True)})
         bsiLicensing.LinksPersistInfo.Clear()
         bsiLicensing.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiChangeRegistration, False), L(bbiActivate, False), L(bbiLicenseBackup, False), L(bbiLicenseRestore, False), L(bbiModifyCompanyKey, False)})
     End Sub

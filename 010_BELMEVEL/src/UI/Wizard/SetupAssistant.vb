@@ -424,6 +424,8 @@ Friend Class SetupAssistant
         If sSecurity <> "Y" Then sPassword = ""
 
         Try
+            ' The company's UID names it to the data-sync service.
+            FeatureSet.UID = Guid.NewGuid().ToString()
             SaveFeaturesDetails(CompKey(GetDatabase()), FeatureSet)
 
             Const sPeriodSQL As String = "INSERT INTO tblAccountingPeriods (FiscalPeriodID, FiscalPeriod, StartDate, EndDate) VALUES (@p0, @p1, @p2, @p3)"
