@@ -28,9 +28,12 @@ Public Class LicenseParam
                 data(GetLicense.LICENSE_MESSAGE) = "Licence extended"
             Else
                 data(GetLicense.LICENSE_MESSAGE) = "Licence not extended"
+                data(GetLicense.USERS_ALLOWED) = "0"
             End If
         Catch ex As Exception
+            ' A refused extension grants no users.
             data(GetLicense.LICENSE_MESSAGE) = "Licence not extended (" & ex.Message & ")"
+            data(GetLicense.USERS_ALLOWED) = "0"
         End Try
     End Sub
 

@@ -20,6 +20,7 @@ Partial Class dlgLicenseBackup
         Me.Button1 = New Landevel.UI.XpButton2
         Me.Button2 = New Landevel.UI.XpButton2
         Me.Button3 = New Landevel.UI.XpButton2
+        Me.cmdClose = New Landevel.UI.XpButton2
         Me.SuspendLayout()
         '
         'TextBox1
@@ -55,9 +56,20 @@ Partial Class dlgLicenseBackup
         Me.Button3.TabIndex = 6
         Me.Button3.Text = "Restore"
         '
+        'cmdClose
+        '
+        Me.cmdClose.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.cmdClose.Location = New System.Drawing.Point(310, 40)
+        Me.cmdClose.Name = "cmdClose"
+        Me.cmdClose.Size = New System.Drawing.Size(146, 24)
+        Me.cmdClose.TabIndex = 7
+        Me.cmdClose.Text = "Close"
+        '
         'dlgLicenseBackup
         '
+        Me.CancelButton = Me.cmdClose
         Me.ClientSize = New System.Drawing.Size(496, 242)
+        Me.Controls.Add(Me.cmdClose)
         Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Button1)
@@ -71,4 +83,5 @@ Partial Class dlgLicenseBackup
     Friend WithEvents Button1 As Landevel.UI.XpButton2
     Friend WithEvents Button2 As Landevel.UI.XpButton2
     Friend WithEvents Button3 As Landevel.UI.XpButton2
+    Friend WithEvents cmdClose As Landevel.UI.XpButton2
 End Class

@@ -21,7 +21,17 @@ Partial Friend Class dlgRegistration
 
     End Sub
     Private Sub dlgRegistration_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
+        ' The details to register are entered here. Changing a registration opens on the saved
+        ' serial number, and Register is offered once the serial number is valid.
+        For Each field As Control In New Control() {txtName, txtOrganization, txtEMail, txtMobileNo, txtPhoneNo, txtCity, txtState, txtCountry, txtSerialNumber}
+            field.Enabled = True
+        Next
+        If editRegistration Then
+            txtSerialNumber.Text = GetSetting("Valnerex", "License", GetLicense.SERIAL_NUMBER.ToString, "")
+            txtSerialNumber_Validating(txtSerialNumber, New CancelEventArgs)
+        Else
+            cmdRegister.Enabled = True
+        End If
     End Sub
 
     Private Sub cmdRegister_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRegister.Click
@@ -129,7 +139,7 @@ Partial Friend Class dlgRegistration
 
     End Sub
 
-    Private Sub txtSerialNumber_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtSerialNumber_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtSerialNumber.Validating
 
         ' Registering is allowed only when the trimmed serial number is exactly 16 characters.
         cmdRegister.Enabled = Len(Trim(Me.txtSerialNumber.Text.ToString)) = 16
@@ -137,7 +147,7 @@ Partial Friend Class dlgRegistration
 
     End Sub
 
-    Private Sub txtEMail_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtEMail_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtEMail.Validating
 
     End Sub
 
