@@ -27,13 +27,21 @@ Public Class ImportBridge
     Private cn As ADODB.Connection
     Private pGroups, pLedgers, pUnits, pStockGroups, pVoucherTypes As Dictionary(Of String, Integer)
 
+    ''' <summary>The date the company's financial year begins on (the wizard's year start); none keeps it.</summary>
+    Private mYearStart As Date
+
     ''' <summary>
     ''' Opens the company database (a Jet file name reaches the database named after the file) and
-    ''' imports the masters, then the day book; an empty path skips that file.
+    ''' imports the masters, then the day book; an empty path skips that file. A file that is not
+    ''' well-formed XML is refused (XmlException) before anything is written.
     ''' </summary>
-    Sub New(ByVal DatabasePath As String, ByVal MasterXMLPath As String, ByVal TransactionXMLPath As String)
+    Sub New(ByVal DatabasePath As String, ByVal MasterXMLPath As String, ByVal TransactionXMLPath As String, Optional ByVal YearStart As Date = Nothing)
+        If MasterXMLPath <> "" Then LoadNavigator(MasterXMLPath)
+        If TransactionXMLPath <> "" Then LoadNavigator(TransactionXMLPath)
+        mYearStart = YearStart
         cn = OpenDatabase(DatabasePath)
         Try
+            If mYearStart <> Nothing Then UpdateFinancialYearDate()
             If MasterXMLPath <> "" Then
                 LoadXMLforMaster(MasterXMLPath)
                 InsertsMasterRecords()
@@ -47,7 +55,12 @@ Public Class ImportBridge
         End Try
     End Sub
 
+    ''' <summary>The company's financial year and its books begin on the year-start date.</summary>
     Private Sub UpdateFinancialYearDate()
+        Dim cmd As New ADODB.Command With {.ActiveConnection = cn, .CommandText = "UPDATE CompanyFeatures SET FinancialYearFrom = ?, BooksBeginningFrom = ?"}
+        cmd.Parameters.Append(cmd.CreateParameter("FinancialYearFrom", ADODB.DataTypeEnum.adDate, ADODB.ParameterDirectionEnum.adParamInput, , mYearStart))
+        cmd.Parameters.Append(cmd.CreateParameter("BooksBeginningFrom", ADODB.DataTypeEnum.adDate, ADODB.ParameterDirectionEnum.adParamInput, , mYearStart))
+        cmd.Execute()
     End Sub
 
     ''' <summary>
@@ -71,10 +84,13 @@ Public Class ImportBridge
         Currency()
         CostCategory()
         CostCentre()
+        CostCentreClass()
         Groups()
         Ledgers()
         Godowns()
         StockGroups()
+        StockCategory()
+        PriceLevel()
         StockItems()
         VoucherTypes()
     End Sub
@@ -182,11 +198,13 @@ Public Class ImportBridge
     End Sub
     <Obsolete> _
     Private Sub CostCentreClass()
+        StoreNames("//COSTCENTRECLASS", "tblCostCentreClass", "ID", "Name")
     End Sub
     Private Sub Groups()
         pGroups = StoreTree("//GROUP", "[Group]", "GroupID", True)
     End Sub
     Private Sub PriceLevel()
+        StoreNames("//PRICELEVEL", "tblPriceLevel", "ID", "Name")
     End Sub
     ''' <summary>Ledgers under their PARENT group (a group not yet stored is added at the top).</summary>
     Private Sub Ledgers()
@@ -207,6 +225,7 @@ Public Class ImportBridge
         StoreNames("//GODOWN", "tblGodown", "ID", "Name")
     End Sub
     Private Sub StockCategory()
+        StoreNames("//STOCKCATEGORY", "tblStockCategory", "ID", "Name")
     End Sub
     Private Sub StockGroups()
         pStockGroups = StoreTree("//STOCKGROUP", "StockGroup", "StockGroupID", False)

@@ -320,7 +320,13 @@ Partial Public Class frmWizard
         Dim bKill As Boolean = False
 
         If bKill = False Then
-            ImportXMLfile()
+            Try
+                ImportXMLfile()
+            Catch ex As Exception
+                ' A file that cannot be read (not well-formed XML) is refused with its reason.
+                Error_Msg(ex)
+                Return
+            End Try
             Me.PrgBar.Value = 50
             MsgBox("Update completed", MsgBoxStyle.OkOnly, "BELMEVEL.Bridge")
         Else
@@ -351,7 +357,10 @@ errhandler:
             System.IO.File.Delete(GetSetting("Bridge", "Import", "File1") & "~temp.mdb")
         End If
         ' Masters (Master Data) and the day book (Export File) into the company (Database Location).
-        Dim bridge As New ImportBridge(Me.txtDBPath.Text, Me.txtMaster.Text, Me.txtDataFileName.Text)
+        ' The company's financial year begins on the year-start date given with the Tally data
+        ' (left empty, at its least value, the company's year stays).
+        Dim yearStart As Date = If(Me.dtYearStartDate.DateTime > Me.dtYearStartDate.Properties.MinValue, Me.dtYearStartDate.DateTime, Nothing)
+        Dim bridge As New ImportBridge(Me.txtDBPath.Text, Me.txtMaster.Text, Me.txtDataFileName.Text, yearStart)
     End Sub
 #End Region
 #Region "Wizard related Methods"

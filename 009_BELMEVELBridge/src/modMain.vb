@@ -85,6 +85,7 @@ Public Module modMain
     ''' <summary>Creates the export database (exptop.mdb) in the working folder.</summary>
     Public Sub ExportDatabaseStructure()
         Dim exportFile As String = Path.Combine(WorkingDirectory, "exptop.mdb")
+        Directory.CreateDirectory(WorkingDirectory)
         If Not File.Exists(exportFile) Then File.Create(exportFile).Close()
     End Sub
 
