@@ -11,6 +11,17 @@ Imports Xunit
 ''' </summary>
 Partial Public Class RegistrationTests
 
+    ''' <summary>The licence server stand-in on a free port of this machine, which the licensing part's setting then names.</summary>
+    Private Shared Function StartServer() As Net.HttpListener
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port As Integer = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+        Dim settings As System.Configuration.ApplicationSettingsBase = CType(GetType(LicenseParam).Assembly.GetType("BELMEVEL.Valnerex.Licensing.My.MySettings").GetProperty("Default").GetValue(Nothing), System.Configuration.ApplicationSettingsBase)
+        settings("Valnerex_Licensing_LicenseLocalServer_WebService") = "http://127.0.0.1:" & port & "/License.asmx"
+        Return LicenseServer.Program.Start(port)
+    End Function
+
     Private Shared Function Member(ByVal owner As Object, ByVal name As String) As Control
         Return CType(owner.GetType().GetProperty(name, Flags).GetValue(owner), Control)
     End Function

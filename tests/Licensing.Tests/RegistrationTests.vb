@@ -9,7 +9,7 @@ Imports Xunit
 ''' </summary>
 Public Class RegistrationTests
 
-    Private Shared ReadOnly Server As Net.HttpListener = LicenseServer.Program.Start(8732)
+    Private Shared ReadOnly Server As Net.HttpListener = StartServer()
     Private Shared ReadOnly Licensing As Assembly = GetType(LicenseParam).Assembly
     Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
 
