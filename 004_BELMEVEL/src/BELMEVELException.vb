@@ -58,12 +58,17 @@ Public NotInheritable Class BELMEVELException : Inherits ApplicationException
     '''    properties/methods 
     ''' </summary>
     ''' <remarks></remarks>
+    ''' <summary>The error of that case, with its text (ErrorCases.resx; the case's name where it has none) as ErrorString and Message.</summary>
     Public Sub New(ByVal errorEnum As ErrorCases)
-        ' MyBase.New() with no arguments leaves Message at the framework default text and
-        ' InnerException as Nothing.
-        MyBase.New()
-
+        MyBase.New(ErrorText(errorEnum))
+        mErrorCause = errorEnum
+        mErrorString = Message
     End Sub
+
+    Private Shared Function ErrorText(ByVal errorEnum As ErrorCases) As String
+        If exceptionResource Is Nothing Then exceptionResource = New System.Resources.ResourceManager("BELMEVEL.ErrorCases", GetType(BELMEVELException).Assembly)
+        Return If(exceptionResource.GetString(errorEnum.ToString()), errorEnum.ToString())
+    End Function
 
     Public Sub New(ByVal errorEnum As ErrorCases, ByVal originalException As Exception)
         ' originalException is not passed to MyBase.New, so InnerException stays Nothing for this

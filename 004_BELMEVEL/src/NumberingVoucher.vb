@@ -75,6 +75,7 @@ Public Class NumberingVoucher
 
     Public Sub ReNumberVoucherWhenVoucherDeleted(ByVal vouchersID As Integer)
         'This method should work only when user deletes voucher.
+        RenumberLaterVouchers(vouchersID, vouchersID)
     End Sub
 
     Public Sub ReNumberVoucherWhenVoucherInsert(ByVal vouchersID As Integer)
@@ -82,7 +83,51 @@ Public Class NumberingVoucher
 
         'call this method when user is inserting new voucher
         'ie : in Voucher base form set suitable voucher date and vouchertype after the SetFormLanguage method.
+        RenumberLaterVouchers(vouchersID, 0)
     End Sub
+
+    ''' <summary>
+    ''' Gives the vouchers of the voucher's type that come after it (date order) the numbers of
+    ''' their places; leftOut (the voucher being deleted) is not counted.
+    ''' </summary>
+    Private Sub RenumberLaterVouchers(ByVal vouchersID As Integer, ByVal leftOut As Integer)
+        Dim v As DataTable = getDatatable("SELECT VoucherTypesID, VoucherDate FROM Vouchers WHERE VouchersID = @p0", vouchersID)
+        If v.Rows.Count = 0 Then Exit Sub
+        For Each later As DataRow In getDatatable("SELECT VouchersID, VoucherDate FROM Vouchers WHERE VoucherTypesID = @p0 AND VouchersID <> @p3 AND (VoucherDate > @p1 OR (VoucherDate = @p1 AND VouchersID > @p2)) ORDER BY VoucherDate, VouchersID",
+                                                  v.Rows(0)("VoucherTypesID"), v.Rows(0)("VoucherDate"), vouchersID, leftOut).Rows
+            ExecuteNonQuery("UPDATE Vouchers SET VoucherNumber = @p0 WHERE VouchersID = @p1",
+                            NumberAt(CDate(later("VoucherDate")), CInt(v.Rows(0)("VoucherTypesID")), CInt(later("VouchersID")), leftOut), later("VouchersID"))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The number of the voucher (vouchersID; Integer.MaxValue for a new one) of the type dated
+    ''' voucherDate: the type's starting number plus the count of its vouchers before it in date
+    ''' order since the numbering last restarted (VoucherRestartNumbering: its latest RestartFrom
+    ''' on or before the date, StartingNo when a number, else 1), between the prefix and suffix of
+    ''' the type that apply on the date (VoucherPrefix, VoucherSuffix: the latest RestartFrom on or
+    ''' before it, or one with none). leftOut is not counted.
+    ''' </summary>
+    Private Function NumberAt(ByVal voucherDate As Date, ByVal voucherTypeID As Integer, ByVal vouchersID As Integer, Optional ByVal leftOut As Integer = 0) As String
+        Dim day As Date = voucherDate.Date
+        Dim start As Integer = 1
+        Dim since As Object = DBNull.Value
+        Dim restart As DataTable = getDatatable("SELECT TOP 1 RestartFrom, StartingNo FROM VoucherRestartNumbering WHERE VTypeID = @p0 AND RestartFrom < @p1 ORDER BY RestartFrom DESC, ID DESC", voucherTypeID, day.AddDays(1))
+        If restart.Rows.Count > 0 Then
+            since = CDate(restart.Rows(0)("RestartFrom")).Date
+            If IsNumeric(restart.Rows(0)("StartingNo")) Then start = CInt(restart.Rows(0)("StartingNo"))
+        End If
+        Dim before As Object = getDatatable("SELECT COUNT(*) FROM Vouchers WHERE VoucherTypesID = @p0 AND VouchersID <> @p3 AND (@p4 IS NULL OR VoucherDate >= @p4) AND (VoucherDate < @p1 OR (VoucherDate < @p2 AND VouchersID < @p5))",
+                                            voucherTypeID, day, day.AddDays(1), leftOut, since, vouchersID).Rows(0)(0)
+        Return Particulars("VoucherPrefix", voucherTypeID, day) & (start + CInt(before)).ToString() & Particulars("VoucherSuffix", voucherTypeID, day)
+    End Function
+
+    ''' <summary>The prefix or suffix (table) of the voucher type that applies on the day; "" when none.</summary>
+    Private Function Particulars(ByVal table As String, ByVal voucherTypeID As Integer, ByVal day As Date) As String
+        Dim rows As DataTable = getDatatable("SELECT TOP 1 Particulars FROM " & table & " WHERE VTypeID = @p0 AND (RestartFrom IS NULL OR RestartFrom < @p1) ORDER BY RestartFrom DESC", voucherTypeID, day.AddDays(1))
+        If rows.Rows.Count = 0 Then Return String.Empty
+        Return CheckNullString(rows.Rows(0)(0))
+    End Function
 
     Private Function setNewlyInsertedVoucherNumber(ByVal vouchersID As Integer) As Decimal
         'This method is going to reset the Voucher Number only in vouchers table for every vouchertypeID.
@@ -190,7 +235,7 @@ Public Class NumberingVoucher
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overloads Shared Function GetNewVoucherNumber(ByVal VoucherDate As Date, ByVal VoucherTypeID As Integer) As String
-
+        Return GetVoucherNumber(VoucherDate, VoucherTypeID)
     End Function 'GetNewVoucherNumber
 
     ''' <summary>
@@ -202,9 +247,11 @@ Public Class NumberingVoucher
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overloads Shared Function GetNewVoucherNumber(ByVal VoucherDate As Date, ByVal VoucherTypeID As Integer, ByVal VoucherID As Integer) As String
+        Return GetVoucherNumber(VoucherDate, VoucherTypeID, VoucherID)
     End Function 'GetNewVoucherNumber
 
     Public Overloads Shared Function GetNewVoucherNumber(ByVal VoucherDate As Date, ByVal VoucherTypeID As Integer, ByVal VoucherID As Integer, ByVal editModeVoucherDate As Date) As String
+        Return GetVoucherNumber(VoucherDate, VoucherTypeID, VoucherID, editModeVoucherDate)
     End Function
 
     ''' <summary>
@@ -212,6 +259,9 @@ Public Class NumberingVoucher
     ''' Date.MinValue rather than a null.
     ''' </summary>
     Private Shared Function GetVoucherNumber(ByVal VoucherDate As Date, ByVal VoucherTypeID As Integer, Optional ByVal VoucherID As Integer = -1, Optional ByVal editModeVoucherDate As Date = Nothing) As String
+        Using numbering As New NumberingVoucher()
+            Return numbering.NumberAt(VoucherDate, VoucherTypeID, If(VoucherID > 0, VoucherID, Integer.MaxValue))
+        End Using
     End Function 'GetVoucherNumber
 
 

@@ -77,7 +77,7 @@ Imports Extension
     Public Sub Dispose()
     End Sub
     ''' <summary>
-    ''' An entry needs two ledgers at least, and its debits must equal its credits; the error
+    ''' An entry needs two ledgers at least, each line an amount, and its debits must equal its credits; the error
     ''' (ErrorCases name) goes to ErrorMessages.
     ''' </summary>
     Private Function InternalIsValid() As Boolean
@@ -85,6 +85,8 @@ Imports Extension
         ErrorMessages = New ArrayList
         If LIST_ACCOUNTINGALLOCATIONS.Count < 2 Then
             ErrorMessages.Add(ErrorCases.AtleastTwoLedgersShouldExistInAnEntry.ToString())
+        ElseIf AccountingAllocations.Any(Function(a) a.Amount = 0) Then
+            ErrorMessages.Add(ErrorCases.InvalidTransaction.ToString())
         ElseIf LIST_ACCOUNTINGALLOCATIONS.TotalAmount(True) <> LIST_ACCOUNTINGALLOCATIONS.TotalAmount(False) Then
             ErrorMessages.Add(ErrorCases.VoucherTotalsDoNotMatch.ToString())
         Else

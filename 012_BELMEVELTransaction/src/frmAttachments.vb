@@ -16,6 +16,16 @@ Partial Friend Class frmAttachments
     ''' <summary>The document whose attachments are edited (its Attachments list).</summary>
     Public Property DraderelDoc() As Object
 
+    ''' <summary>The document's attachments (ATTACHMENTS rows of its Guid), as loaded.</summary>
+    Private attachments As DataTable
+
+    ''' <summary>The first of the document's attachments once the dialog closed (0 when it has none).</summary>
+    Public ReadOnly Property AttachmentID() As Integer
+        Get
+            Return CInt(CheckNullDecimal(New Global.BELMEVEL.DBMisc().ExecuteQueryReturnField("SELECT MIN(ID) FROM ATTACHMENTS WHERE GUID = @p0", DraderelDoc.Guid)))
+        End Get
+    End Property
+
     ''' <summary>The grid's texts as loaded, to tell whether the user changed anything.</summary>
     Private mOriginal As New List(Of String)
 
@@ -128,26 +138,24 @@ Partial Friend Class frmAttachments
     Private Sub FillAttachments()   ' Display data on grid.
         ' With no records, one blank row is still prepared so the user can add the first
         ' attachment.
-        If ParentForm.RecordCount = 0 Then  ' No Data
-            Style_AddNewRow(1, True)
-        Else
-            Dim currRow As Integer = 1
-            ' Item numbers are probed from 1 upward. The loop stops at the first missing number,
-            ' so items after a gap are not styled.
-            While Not DraderelDoc.Attachments.Exist(DRADEREL.upAttachments.ItemNumber, currRow.ToString) Is Nothing
-                Style_AddNewRow(currRow, True)
-                currRow += 1
-            End While
-        End If
-        ' RowCount is set to the number of visible rows, not to the number of rows styled above.
-        grd.RowCount = grd.NumberOfDisplayedRows
+        ' RowCount is set to the number of visible rows, at least one more than the attachments.
+        grd.RowCount = Math.Max(grd.NumberOfDisplayedRows, attachments.Rows.Count + 1)
+        For currRow As Integer = 1 To grd.RowCount
+            Style_AddNewRow(currRow, True)
+            If currRow > attachments.Rows.Count Then Continue For
+            grd.Item(currRow, DRADEREL.upAttachments.ItemNumber).Text = currRow.ToString()
+            grd.Item(currRow, DRADEREL.upAttachments.AttachmentFileName).Text = CheckNullString(attachments.Rows(currRow - 1)("SERVERFILENAME"))
+            grd.Item(currRow, DRADEREL.upAttachments.AttachmentDescription).Text = CheckNullString(attachments.Rows(currRow - 1)("DESCRIPTION"))
+        Next
     End Sub
 
     Private Sub GetAttachments()
+        attachments = New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT * FROM ATTACHMENTS WHERE GUID = @p0 ORDER BY ID", DraderelDoc.Guid)
     End Sub
 
     Private Sub GridLoad()
-        Dim iRowCount As Integer = 1
+        ' The captions go in row 0, the grid's column-header row; the attachments start at row 1.
+        Dim iRowCount As Integer = 0
         grd.DataBindings.Clear()
         grd.ColCount = 1
 
@@ -186,23 +194,26 @@ Partial Friend Class frmAttachments
             grd.Item(dRow, iColCounter).ControlType = GridTextControlType.TextBox
             grd.Item(dRow, iColCounter).CellModel = grd.CellModels("TextBoxCellModel")
             grd.Item(dRow, iColCounter).HorizontalAlignment = GridHorizontalAlignment.Left
-
-
-            ' The push button goes on column 2 by position, not by constant, while the click
-            ' handler acts on the AttachmentFileName column.
-            If iColCounter = 1 Then
-                grd.Item(dRow, iColCounter + 1).CellModel = grd.CellModels("PushButtonCellModel")
-                grd.Item(dRow, iColCounter + 1).HorizontalAlignment = GridHorizontalAlignment.Center
-
-            End If
         Next
+        ' The file-name cell is the push button the click handler answers (it opens the file dialog).
+        grd.Item(dRow, DRADEREL.upAttachments.AttachmentFileName).CellModel = grd.CellModels("PushButtonCellModel")
+        grd.Item(dRow, DRADEREL.upAttachments.AttachmentFileName).HorizontalAlignment = GridHorizontalAlignment.Center
     End Sub
 
     Private Function ValidateGrid(ByRef dRow As Integer, ByRef dCol As Integer, ByVal sValue As String, ByVal iID As Integer) As Boolean
         Return True
     End Function
 
+    ''' <summary>Keeps the grid's files (with their descriptions) as the document's attachments.</summary>
     Private Function ValidGRD() As Boolean
+        Dim db As New Global.BELMEVEL.DBMisc
+        db.ExecSQLQuery("DELETE FROM ATTACHMENTS WHERE GUID = @p0", DraderelDoc.Guid)
+        For r As Integer = 1 To grd.RowCount
+            Dim file As String = grd.Item(r, DRADEREL.upAttachments.AttachmentFileName).Text
+            If file = String.Empty Then Continue For
+            db.ExecSQLQuery("INSERT INTO ATTACHMENTS (GUID, FILENAME, EXTENSION, SERVERFILENAME, DESCRIPTION) VALUES (@p0, @p1, @p2, @p3, @p4)",
+                            DraderelDoc.Guid, IO.Path.GetFileName(file), IO.Path.GetExtension(file), file, grd.Item(r, DRADEREL.upAttachments.AttachmentDescription).Text)
+        Next
         Return True
     End Function
 

@@ -173,82 +173,82 @@ Public Class frmEditVouchers
 
 
 #Region "- - - Export Interfaces - - ."
-    Private Sub BarButtonItemExcel_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BarButtonItemExcel_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem14.ItemClick
 
         ' The filter and the extension are passed separately, so both must name the same format
         ' when another export is added.
         ExportTo(EXCEL_FILTER, ".xls", (AddressOf Me.grd.ExportToXls))
     End Sub
 
-    Private Sub BarButtonPDF_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BarButtonPDF_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem15.ItemClick
 
         ExportTo(PDF_FILTER, ".pdf", (AddressOf Me.grd.ExportToPdf))
 
     End Sub
 
-    Private Sub BarButtonHTML_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BarButtonHTML_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem16.ItemClick
 
         ExportTo(HTML_FILTER, ".html", (AddressOf Me.grd.ExportToHtml))
 
     End Sub
 
-    Private Sub BarButtonMHT_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BarButtonMHT_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem17.ItemClick
 
         ExportTo(MHTML_FILTER, ".mht", (AddressOf Me.grd.ExportToMht))
 
     End Sub
 
-    Private Sub BarButtonRTF_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BarButtonRTF_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem18.ItemClick
 
         ExportTo(RTF_FILTER, ".rtf", (AddressOf Me.grd.ExportToRtf))
 
     End Sub
 
-    Private Sub BarButtonText_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BarButtonText_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem19.ItemClick
 
         ExportTo(TEXT_FILTER, ".txt", (AddressOf Me.grd.ExportToText))
 
     End Sub
 #End Region
 
-    Private Sub BarButtonColumnChooser_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BarButtonColumnChooser_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonColumnChooser1.ItemClick
         Me.GridView1.ColumnsCustomization()
     End Sub
 
-    Private Sub BarButtonGroupByBox_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BarButtonGroupByBox_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem22.ItemClick
         ' This toggles the group panel that CustomizeView hides when the form is built.
         Me.GridView1.OptionsView.ShowGroupPanel = Not Me.GridView1.OptionsView.ShowGroupPanel
     End Sub
 
-    Private Sub BarButtonFullExpand_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BarButtonFullExpand_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonFullExpand1.ItemClick
         OneFunctionToBindAllControls.FullExpand(Me.GridView1)
     End Sub
 
-    Private Sub BarButtonFullCollapse_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BarButtonFullCollapse_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonFullCollapse1.ItemClick
         OneFunctionToBindAllControls.FullCollapse(Me.GridView1)
     End Sub
 
 #Region "Toolbar"
 
-    Private Sub BarButtonClose_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BarButtonClose_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonClose1.ItemClick
         Me.Close()
     End Sub
 
-    Private Sub BarButtonSave_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BarButtonSave_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonSave1.ItemClick
         Save()
     End Sub
-    Private Sub BarButtonPrint_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BarButtonPrint_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonPrint1.ItemClick
 
         commonFunctionsLib.Print(Me.grd)
     End Sub
-    Private Sub BarButtonFilter_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BarButtonFilter_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonFilter1.ItemClick
     End Sub
 
-    Private Sub BarButtonRefresh_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BarButtonRefresh_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonRefresh.ItemClick
         RefreshGridData()
     End Sub
 
-    Private Sub BarButtonPreview1_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BarButtonPreview1_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonPreview1.ItemClick
         commonFunctionsLib.Preview(Me.grd)
     End Sub
 #End Region

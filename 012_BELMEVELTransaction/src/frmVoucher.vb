@@ -223,9 +223,15 @@ Public Class frmVoucher
     ''' cannot be told apart from passing MinValue explicitly.
     ''' </summary>
     Public Sub New(ByVal iVouchersID As Integer, ByVal bMemorizedDocument As Boolean, ByVal bDummyAddMode As Boolean, Optional ByVal MemorizeDate As DateTime = Nothing)
+        Me.New(iVouchersID)
+        IsMemorizedEntry = bMemorizedDocument
+        IsDummyAddMode = bDummyAddMode
+        If MemorizeDate <> Nothing Then StartDateTime = MemorizeDate
     End Sub
 
     Public Sub New(ByVal iVoucherTypeID As Integer, ByVal voucherDate As DateTime)
+        Me.New(iVoucherTypeID, False)
+        StartDateTime = voucherDate
     End Sub
 
     Public Sub New(ByVal iVoucherTypeID As Integer, ByVal bDummyAddMode As Boolean)
@@ -238,13 +244,22 @@ Public Class frmVoucher
     ''' first; both are plain Integers, so the compiler cannot catch one passed as the other.
     ''' </summary>
     Public Sub New(ByVal iVouchersID As Integer)
+        Me.New(GetVoucherTypeID(iVouchersID), False)
+        VouchersID = iVouchersID
     End Sub
 
     Public Sub New(ByVal v As DRADEREL.GeneralVoucher)
+        Me.New(v.VoucherTypeID, False)
+        OldVoucher = v
     End Sub
 
     Public Sub New(ByVal iVoucherTypeID As Integer, ByVal VoucherDate As DateTime, ByVal bIsSingleEntryMode As Boolean)
+        Me.New(iVoucherTypeID, VoucherDate)
+        Me.bIsSingleEntryMode = bIsSingleEntryMode
     End Sub
+
+    ''' <summary>The voucher loaded is entered as a new one (a memorized voucher recalled): no ID, the start date, the next number.</summary>
+    Private IsDummyAddMode As Boolean
 
 #End Region
 
@@ -253,7 +268,8 @@ Public Class frmVoucher
     End Sub
     Private Sub DTP_VoucherDate_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
-    Private Sub DTP_VoucherDate_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DTP_VoucherDate_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles DTP_VoucherDate.Validated
+        DisplayNewVoucherNumber()
     End Sub
 
     Private Sub txt_Narration_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
@@ -379,6 +395,7 @@ Public Class frmVoucher
     End Function
 
     Protected Overrides Sub AfterMasterSave2(ByVal e As BELMEVEL.MasterSaveEventArgs)
+        StartDateTime = DTP_VoucherDate.Value.Date
         LoadVoucher(0)
     End Sub
 
@@ -394,8 +411,7 @@ Public Class frmVoucher
     ''' </summary>
     Private Sub CalculateDebitCreditTotal(ByRef cDebitAmount As Decimal, ByRef cCreditAmount As Decimal)
         For r As Integer = iStartRow To grd.RowCount
-            cDebitAmount += grd.GetDecimal(r, eCol.DebitAmt)
-            cCreditAmount += grd.GetDecimal(r, eCol.CreditAmt)
+            If grd(r, eCol.DrCr).Text = "Dr" Then cDebitAmount += grd.GetDecimal(r, eCol.DebitAmt) Else cCreditAmount += grd.GetDecimal(r, eCol.CreditAmt)
         Next
     End Sub
 
@@ -442,6 +458,18 @@ Public Class frmVoucher
     End Sub
 
     Protected Overrides Sub Delete()
+        If Not IsInEditMode OrElse voucher Is Nothing Then Exit Sub
+        If MessageBox.Show(Me, Msg.DeleteConfirmation, Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then Exit Sub
+        Using numbering As New Global.BELMEVEL.NumberingVoucher()
+            numbering.ReNumberVoucherWhenVoucherDeleted(VouchersID)
+        End Using
+        Try
+            voucher.Delete()
+        Catch ex As ApplicationException
+            ShowErrorMsgBox(ex.Message)
+            Exit Sub
+        End Try
+        LoadVoucher(0)
     End Sub
 
     Private Function DisplayBillwiseForm(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal AA As AccountingAllocation) As Boolean
@@ -469,6 +497,7 @@ Public Class frmVoucher
     End Function
 
     Private Sub DisplayNewVoucherNumber()
+        If Not IsInEditMode Then txtVoucherNo.Text = GetNewVoucherNumber(DTP_VoucherDate.Value, VoucherTypeID)
     End Sub
 
     Private Sub DisplayServiceTaxBillwiseForm(ByVal AA As AccountingAllocation, ByVal rowindex As Integer, Optional ByVal IsJournal As Boolean = False, Optional ByVal IsFromTDS As Boolean = False)
@@ -513,6 +542,12 @@ Public Class frmVoucher
 
     Private Function DrCrStyleRow(ByVal rowIndex As Integer, ByVal IsDr As Boolean, Optional ByVal AA As AccountingAllocation = Nothing) As Integer
         grd(rowIndex, eCol.DrCr).Text = If(IsDr, "Dr", "Cr")
+        ' An amount already in the other side's column moves to this side's.
+        Dim other As eCol = If(IsDr, eCol.CreditAmt, eCol.DebitAmt)
+        If grd(rowIndex, other).Text <> String.Empty Then
+            grd.SetText(rowIndex, If(IsDr, eCol.DebitAmt, eCol.CreditAmt), grd(rowIndex, other).Text)
+            grd.SetText(rowIndex, other, String.Empty)
+        End If
         grd(rowIndex, eCol.DebitAmt).ReadOnly = Not IsDr
         grd(rowIndex, eCol.CreditAmt).ReadOnly = IsDr
         Return rowIndex
@@ -524,12 +559,13 @@ Public Class frmVoucher
 #Region "Public Methods"
 
     Public Sub EmptyFill() Implements ITransaction.EmptyFill
+        Document = New GeneralVoucher With {.Guid = System.Guid.NewGuid().ToString()}
         grd.RowCount = 0
         grd.RowCount = DefaultRows
         DrCrStyleRow(iStartRow, VDP.IsFirstEntryDr())
         DrCrStyleRow(iStartRow + 1, Not VDP.IsFirstEntryDr())
-        DTP_VoucherDate.Value = Date.Today
-        txtVoucherNo.Text = String.Empty
+        DTP_VoucherDate.Value = StartDateTime
+        DisplayNewVoucherNumber()
         txt_ReferenceNo.Text = String.Empty
         txt_Narration.Text = String.Empty
         ShowDebitCreditTotal()
@@ -553,9 +589,7 @@ Public Class frmVoucher
     End Sub
 
     Private Sub FillData(ByVal iVouchersID As Integer)
-
-
-
+        LoadVoucher(CObj(DRADEREL.Voucher.GetVoucher(iVouchersID)))
     End Sub
 
     Private Sub FillFormtoIssue()
@@ -590,6 +624,7 @@ Public Class frmVoucher
     Private Function GetAccountingAllocationObject(ByVal rowIndex As Integer) As AccountingAllocation
         Dim AA As New AccountingAllocation
         AA.LedgerID = CInt(GetProperty(rowIndex, "LedgerID"))
+        AA.LedgerName = grd(rowIndex, eCol.Particulars).Text
         AA.IsDeemedPositive = grd(rowIndex, eCol.DrCr).Text = "Dr"
         AA.Amount = grd.GetDecimal(rowIndex, If(AA.IsDeemedPositive, eCol.DebitAmt, eCol.CreditAmt))
         Return AA
@@ -629,15 +664,24 @@ Public Class frmVoucher
 
     End Function
 
+    ''' <summary>The party's line: the first line with a ledger (the party comes first in every type's entry).</summary>
     Private Function GetPartyAllocationObject() As DRADEREL.AccountingAllocation
+        For r As Integer = iStartRow To grd.RowCount
+            If GetProperty(r, "LedgerID") IsNot Nothing Then Return GetAccountingAllocationObject(r)
+        Next
+        Return Nothing
     End Function
 
 
 
+    ''' <summary>The voucher's party ledger and its name.</summary>
     Private Sub GetPartyLedgerID()
+        GetPartyLedgerID(voucher.PartyLedgerID)
+        If PartyAllocation IsNot Nothing Then voucher.PartyName = PartyAllocation.LedgerName
     End Sub
     Private Sub GetPartyLedgerID(ByRef PartyLedgerID As Integer)
-
+        PartyAllocation = GetPartyAllocationObject()
+        If PartyAllocation IsNot Nothing Then PartyLedgerID = PartyAllocation.LedgerID
     End Sub
 
     Private Function GetProperty(ByVal rowIndex As Integer, ByVal key As Object) As Object
@@ -705,8 +749,8 @@ Public Class frmVoucher
         voucher = CType(Activator.CreateInstance(If(GetType(GeneralVoucher).Assembly.GetType("DRADEREL." & Text), GetType(GeneralVoucher))), GeneralVoucher)
     End Sub
 
-    Private Function GetVoucherTypeID(ByVal VouchersID As Integer) As Integer
-
+    Private Shared Function GetVoucherTypeID(ByVal VouchersID As Integer) As Integer
+        Return CInt(CheckNullDecimal(New Global.BELMEVEL.DBMisc().ExecuteQueryReturnField("SELECT VoucherTypesID FROM Vouchers WHERE VouchersID = @p0", VouchersID)))
     End Function
 
     Public Function GetWindowID() As String Implements BELMEVEL.IWindowID.GetWindowID
@@ -849,14 +893,37 @@ Public Class frmVoucher
 
     Protected Overrides Sub LoadVoucher(ByVal VouchNo As Integer)
         MyBase.LoadVoucher(VouchNo)
-        If VouchNo = 0 Then EmptyFill()
+        If VouchNo = 0 Then EmptyFill() Else FillData(VouchNo)
     End Sub
     ''' <summary>
     ''' A boxed Integer held in an Object variable binds here at compile time, not to the Integer
     ''' overload above.
     ''' </summary>
     Protected Overrides Sub LoadVoucher(ByVal obj As Object)
-
+        Dim v As GeneralVoucher = TryCast(obj, GeneralVoucher)
+        If v Is Nothing Then Exit Sub
+        voucher = v
+        Document = v
+        grd.RowCount = 0
+        For Each AA As AccountingAllocation In v.AccountingAllocations
+            grd.RowCount += 1
+            DrCrStyleRow(grd.RowCount, AA.IsDeemedPositive)
+            grd(grd.RowCount, eCol.Particulars).Text = CheckNullString(New Global.BELMEVEL.DBMisc().ExecuteQueryReturnField("SELECT Name FROM LEDGER WHERE ID = @p0", AA.LedgerID))
+            ExtraData(grd.RowCount) = New Hashtable From {{"LedgerID", AA.LedgerID}}
+            grd.SetText(grd.RowCount, If(AA.IsDeemedPositive, eCol.DebitAmt, eCol.CreditAmt), AA.Amount.ToString("0.##"))
+        Next
+        DTP_VoucherDate.Value = v.VoucherDate
+        txtVoucherNo.Text = v.VoucherNumber
+        txt_ReferenceNo.Text = v.Reference
+        txt_Narration.Text = v.Narration
+        If String.IsNullOrEmpty(v.Guid) OrElse IsDummyAddMode Then v.Guid = System.Guid.NewGuid().ToString()
+        If IsDummyAddMode Then
+            IsDummyAddMode = False
+            MyBase.LoadVoucher(0)
+            DTP_VoucherDate.Value = StartDateTime
+            DisplayNewVoucherNumber()
+        End If
+        ShowDebitCreditTotal()
     End Sub
 
     Protected Overrides Sub Memorize()
@@ -934,12 +1001,18 @@ Public Class frmVoucher
         For r As Integer = iStartRow To grd.RowCount
             If GetProperty(r, "LedgerID") IsNot Nothing Then voucher.LIST_ACCOUNTINGALLOCATIONS.Add(GetAccountingAllocationObject(r))
         Next
+        GetPartyLedgerID()
         Try
             voucher.Save()
         Catch ex As ApplicationException
-            ShowErrorMsgBox(ex.Message)
+            ShowErrorMsgBox(ErrorText(ex.Message))
             Exit Sub
         End Try
+        If Not IsInEditMode Then
+            Using numbering As New Global.BELMEVEL.NumberingVoucher()
+                numbering.ReNumberVoucherWhenVoucherInsert(voucher.PrimaryKeyID)
+            End Using
+        End If
         OnMasterSave(New BELMEVEL.MasterSaveEventArgs With {.VouchersID = voucher.PrimaryKeyID, .Success = True})
     End Sub
 
@@ -961,8 +1034,18 @@ Public Class frmVoucher
     ''' </summary>
     Private Sub SetCurBalanceOfLedgerCombo(ByVal ID As Integer)
     End Sub
+    ''' <summary>The text of an error the voucher reports by its ErrorCases name (other texts as they are).</summary>
+    Private Shared Function ErrorText(ByVal message As String) As String
+        If Not [Enum].IsDefined(GetType(Global.BELMEVEL.ErrorCases), message) Then Return message
+        Return New Global.BELMEVEL.BELMEVELException(CType([Enum].Parse(GetType(Global.BELMEVEL.ErrorCases), message), Global.BELMEVEL.ErrorCases)).Message
+    End Function
+
     Private Sub SetDefaultValuesInDRADERELObject()
+        voucher.PrimaryKeyID = VouchersID
+        voucher.Guid = Document.Guid
         voucher.VoucherTypeID = VoucherTypeID
+        ' A new voucher takes the number of its place by date unless one was typed.
+        If Not IsInEditMode AndAlso (txtVoucherNo.Text = String.Empty OrElse txtVoucherNo.Text = GetNewVoucherNumber(StartDateTime, VoucherTypeID)) Then DisplayNewVoucherNumber()
         voucher.VoucherNumber = txtVoucherNo.Text
         voucher.VoucherDate = DTP_VoucherDate.Value
         voucher.Reference = txt_ReferenceNo.Text
@@ -1065,7 +1148,7 @@ Public Class frmVoucher
     Private Sub frmVoucher_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         OnVoucherTypeChange()
         InitializeGrid()
-        LoadVoucher(0)
+        If OldVoucher IsNot Nothing Then LoadVoucher(CObj(OldVoucher)) Else LoadVoucher(VouchersID)
     End Sub
 
     Private Sub frmVoucher_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)

@@ -446,6 +446,35 @@ Public Class frmVoucherBase
     Private Sub btnClose_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnClose.Click
         Close()
     End Sub
+
+    ''' <summary>Prev and Next show the voucher of the screen's type saved before or after the one shown (a new one: Prev the last).</summary>
+    Private Sub btnPrevNext_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnPrev.Click, btnNext.Click
+        Dim id As Object = New Global.BELMEVEL.DBMisc().ExecuteQueryReturnField(If(sender Is btnPrev,
+            "SELECT MAX(VouchersID) FROM Vouchers WHERE VoucherTypesID = @p0 AND (VouchersID < @p1 OR @p1 = 0)",
+            "SELECT MIN(VouchersID) FROM Vouchers WHERE VoucherTypesID = @p0 AND VouchersID > @p1 AND @p1 > 0"), VoucherTypeID, VouchersID)
+        If id IsNot Nothing AndAlso Not IsDBNull(id) Then LoadVoucher(CInt(id))
+    End Sub
+
+    ''' <summary>Insert starts a new voucher dated as the one shown.</summary>
+    Private Sub btnInsert_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnInsert.Click
+        If IsInEditMode AndAlso Document IsNot Nothing Then StartDateTime = Document.VoucherDate
+        LoadVoucher(0)
+    End Sub
+
+    ''' <summary>Attach edits the attachments of the voucher on screen (kept under its Guid).</summary>
+    Private Sub btnAttachments_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnAttachments.Click
+        If Document Is Nothing Then Exit Sub
+        Using f As New frmAttachments With {.ParentForm = Me, .DraderelDoc = Document}
+            f.ShowDialog(Me)
+            AttachmentID = f.AttachmentID
+        End Using
+        SetAttachmentIDOnVoucher()
+    End Sub
+
+    ''' <summary>Help shows the screen's help text (its title when it has none).</summary>
+    Private Sub btnHelp_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnHelp.Click
+        Help.ShowPopup(btnHelp, If(scHelp.GetHelpString(Me), Text), btnHelp.PointToScreen(Point.Empty))
+    End Sub
 #End Region
 
 End Class

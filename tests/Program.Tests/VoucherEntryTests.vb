@@ -13,7 +13,7 @@ Public Class VoucherEntryTests
     End Sub
 
     ''' <summary>Opens the voucher type's window from the vouchers gallery (Alt+T) and dates it.</summary>
-    Private Shared Function OpenVoucher(ByVal main As MDIMain, ByVal typeName As String) As Form
+    Friend Shared Function OpenVoucher(ByVal main As MDIMain, ByVal typeName As String) As Form
         main.Show()
         Application.DoEvents()
         Press(main, Keys.Alt Or Keys.T)
@@ -27,7 +27,7 @@ Public Class VoucherEntryTests
 
 
     ''' <summary>Types text into the entry grid's cell as a user does (edit, type, Enter).</summary>
-    Private Shared Sub Enter(ByVal voucher As Form, ByVal row As Integer, ByVal col As Integer, ByVal text As String)
+    Friend Shared Sub Enter(ByVal voucher As Form, ByVal row As Integer, ByVal col As Integer, ByVal text As String)
         Dim grd As GridExtensions.DataEntryGrid = CType(voucher.Controls.Find("grd", True).Single(), GridExtensions.DataEntryGrid)
         grd.CurrentCell.MoveTo(row, col)
         grd.CurrentCell.StartEdit()

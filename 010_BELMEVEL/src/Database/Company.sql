@@ -1301,3 +1301,8 @@ CREATE VIEW tmpCancelledvch AS SELECT * FROM Vouchers WHERE IsCancelled = 1
 GO
 CREATE VIEW tmpVchType AS SELECT VoucherTypesID AS Type_ID, Name FROM VoucherTypes
 GO
+
+-- w14 (012 voucher entry): a voucher's attached files, kept under the voucher's Guid (012 frmAttachments,
+-- frmDisplayAttachments): file name, extension, the file's path and a description.
+CREATE TABLE ATTACHMENTS (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, GUID nvarchar(50) NULL, FILENAME nvarchar(255) NULL, EXTENSION nvarchar(20) NULL, SERVERFILENAME nvarchar(1000) NULL, DESCRIPTION nvarchar(255) NULL)
+GO

@@ -13,19 +13,26 @@ Namespace UI
 
         Private WithEvents lvVouchers As New ListView With {.Dock = DockStyle.Fill, .View = View.List, .MultiSelect = False}
 
-        ''' <summary>Lists the company's voucher types (VoucherType rows).</summary>
+        ''' <summary>Lists the company's voucher types (VoucherType rows), then the voucher list (by its name).</summary>
         Public Sub New()
             Text = "Transactions"
             Controls.Add(lvVouchers)
             For Each row As DataRow In New DBHelper().GetDataTable("VoucherType").Rows
                 lvVouchers.Items.Add(New ListViewItem(CStr(row("Name"))) With {.Tag = row("VoucherType_Id")})
             Next
+            lvVouchers.Items.Add(New ListViewItem(GetType(BELMEVEL.Transaction.frmEditVouchers).Name) With {.Tag = GetType(BELMEVEL.Transaction.frmEditVouchers)})
         End Sub
 
         ''' <summary>Opens the chosen voucher type's entry screen (double click or Enter).</summary>
         Private Sub lvVouchers_ItemActivate(ByVal sender As Object, ByVal e As EventArgs) Handles lvVouchers.ItemActivate
             If lvVouchers.SelectedItems.Count = 0 Then Exit Sub
             With lvVouchers.SelectedItems(0)
+                If TypeOf .Tag Is Type Then
+                    Dim f As Form = CType(Activator.CreateInstance(CType(.Tag, Type)), Form)
+                    f.MdiParent = MdiParent
+                    f.Show()
+                    Exit Sub
+                End If
                 WindowFactory.LoadVoucherEntry(.Text, "", CInt(.Tag), False, .Index, True)
             End With
         End Sub

@@ -11,6 +11,8 @@ namespace Syncfusion.Windows.Forms.Grid
         /// <summary>The display pattern of the cells of this model (a date pattern for date cells); stored.</summary>
         public string Pattern { get; set; }
         public GridModel Model { get; private set; }
+        /// <summary>The cell type a cell given this model takes (the built-in models' TextBox, PushButton).</summary>
+        public string CellType { get; set; }
         public virtual GridCellRendererBase CreateRenderer(GridControlBase control) { return new GridCellRendererBase(control, this); }
     }
 }

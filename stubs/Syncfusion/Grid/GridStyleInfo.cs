@@ -61,8 +61,13 @@ namespace Syncfusion.Windows.Forms.Grid
         public string CellType { get; set; }
         /// <summary>The control that edits a text cell (stored).</summary>
         public GridTextControlType ControlType { get; set; }
-        /// <summary>The cell's model (stored).</summary>
-        public GridCellModelBase CellModel { get; set; }
+        /// <summary>The cell's model; a built-in model sets the cell's type as well.</summary>
+        public GridCellModelBase CellModel
+        {
+            get { return cellModel; }
+            set { cellModel = value; if (value != null && value.CellType != null) CellType = value.CellType; }
+        }
+        private GridCellModelBase cellModel;
         public string Format { get; set; }
         public object Tag { get; set; }
         /// <summary>A second tag kept with the cell (stored).</summary>

@@ -1,0 +1,172 @@
+Imports System.Data
+Imports System.Reflection
+Imports BELMEVEL
+Imports BELMEVEL.UI
+
+''' <summary>The accounting voucher window's jobs (012 frmVoucher): numbering, lines, the voucher list, attachments.</summary>
+<Collection("Company")>
+Public Class VoucherJobsTests
+    Private ReadOnly db As CompanyDatabaseFixture
+
+    Public Sub New(ByVal fixture As CompanyDatabaseFixture)
+        db = fixture
+    End Sub
+
+    ''' <summary>Runs test in the main window of the open company.</summary>
+    Private Shared Sub WithMain(ByVal test As Action(Of MDIMain))
+        Dim companies As New BELMEVEL.CompanyCollection
+        companies.OpenCompany("HomeCo", True)
+        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            test(main)
+        Finally
+            main.Hide()
+            main.Dispose()
+            Singleton.BELMEVELInstance = Nothing
+            companies.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>Runs action while answer handles each modal window that opens; the message boxes' texts seen.</summary>
+    Private Shared Function Answering(ByVal answer As Action(Of Form), ByVal action As Action) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim handled As New HashSet(Of Form)
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
+                               If f Is Nothing OrElse Not handled.Add(f) Then Return
+                               Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                               If text IsNot Nothing Then seen.Add(CStr(text.GetValue(f)))
+                               answer(f)
+                           End Sub
+        t.Start()
+        action()
+        t.Dispose()
+        Return seen
+    End Function
+
+    ''' <summary>Clicks the button of a window with that caption.</summary>
+    Private Shared Sub Click(ByVal f As Form, ByVal caption As String)
+        f.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = caption).PerformClick()
+    End Sub
+
+    Private Shared Function Grid(ByVal voucher As Form) As GridExtensions.DataEntryGrid
+        Return CType(voucher.Controls.Find("grd", True).Single(), GridExtensions.DataEntryGrid)
+    End Function
+
+    <Fact>
+    Public Sub ANewVoucherIsNumberedByItsPlaceInItsTypeSinceTheRestartBetweenPrefixAndSuffix()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Vendor DN')", "INSERT INTO LEDGER (Name) VALUES ('Returns DN')",
+                   "INSERT INTO VoucherPrefix (VTypeID, Particulars) VALUES (8, 'DN/')", "INSERT INTO VoucherSuffix (VTypeID, Particulars) VALUES (8, '/26')",
+                   "INSERT INTO VoucherRestartNumbering (VTypeID, RestartFrom, Particulars, StartingNo) VALUES (8, '2026-12-01', 'Additional', 'auto')",
+                   "INSERT INTO Vouchers (EntityType, VoucherTypesID, VoucherNumber, VoucherDate) VALUES ('DebitNote', 8, 'DN/7/26', '2026-11-20')")
+        WithMain(Sub(main)
+                     Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Debit Note")
+                     For Each day As String In New String() {"10/12/2026", "05/12/2026"}
+                         voucher.Controls.Find("DTP_VoucherDate", True).Single().Text = day
+                         VoucherEntryTests.Enter(voucher, 1, 3, "Vendor DN")
+                         VoucherEntryTests.Enter(voucher, 1, 8, "40")
+                         VoucherEntryTests.Enter(voucher, 2, 3, "Returns DN")
+                         VoucherEntryTests.Enter(voucher, 2, 9, "40")
+                         Press(voucher, Keys.Control Or Keys.A)
+                     Next
+                 End Sub)
+        Dim numbers As String() = db.Query("HomeCo", "SELECT VoucherDate, VoucherNumber, PartyName FROM Vouchers WHERE VoucherTypesID = 8 ORDER BY VoucherDate").Rows.Cast(Of DataRow)().Select(Function(r) String.Format("{0:MM-dd} {1} {2}", CDate(r(0)), r(1), r(2))).ToArray()
+        Assert.Equal(New String() {"11-20 DN/7/26 ", "12-05 DN/1/26 Vendor DN", "12-10 DN/2/26 Vendor DN"}, numbers)
+    End Sub
+
+    <Fact>
+    Public Sub AnAmountMovesWithItsLinesSideAndALineWithoutAmountIsRefusedWithItsMessage()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Rent J')", "INSERT INTO LEDGER (Name) VALUES ('Owner J')")
+        WithMain(Sub(main)
+                     Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Journal")
+                     voucher.Controls.Find("txt_Narration", True).Single().Text = "Zero line journal"
+                     VoucherEntryTests.Enter(voucher, 1, 3, "Rent J")
+                     VoucherEntryTests.Enter(voucher, 1, 8, "250")
+                     VoucherEntryTests.Enter(voucher, 1, 2, "Cr")
+                     Assert.Equal({"", "250"}, {Grid(voucher)(1, 8).Text, Grid(voucher)(1, 9).Text})
+                     VoucherEntryTests.Enter(voucher, 2, 2, "Dr")
+                     VoucherEntryTests.Enter(voucher, 2, 3, "Owner J")
+                     Dim seen As List(Of String) = Answering(Sub(box) box.Close(), Sub() Press(voucher, Keys.Control Or Keys.A))
+                     Assert.Equal("Every line of the entry needs an amount.", Assert.Single(seen))
+                 End Sub)
+        Assert.Equal(0, db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Narration = 'Zero line journal'").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub AVoucherDrilledIntoFromTheVoucherListIsAlteredAndDeleted()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Tenant L')", "INSERT INTO LEDGER (Name) VALUES ('Cash L')")
+        Const lines As String = "SELECT a.Amount FROM Vouchers v INNER JOIN AccountingAllocations a ON a.VouchersID = v.VouchersID WHERE v.Narration = 'Drilled receipt'"
+        WithMain(Sub(main)
+                     Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Receipt")
+                     voucher.Controls.Find("txt_Narration", True).Single().Text = "Drilled receipt"
+                     VoucherEntryTests.Enter(voucher, 1, 3, "Tenant L")
+                     VoucherEntryTests.Enter(voucher, 1, 9, "200")
+                     VoucherEntryTests.Enter(voucher, 2, 3, "Cash L")
+                     VoucherEntryTests.Enter(voucher, 2, 8, "200")
+                     Press(voucher, Keys.Control Or Keys.A)
+                     Dim id As Integer = CInt(db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Narration = 'Drilled receipt'").Rows(0)(0))
+
+                     Dim drill = Function() As Form
+                                     Dim list As ListView = main.MdiChildren.OfType(Of TransactionForm)().Single().Controls.OfType(Of ListView)().Single()
+                                     list.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "frmEditVouchers").Selected = True
+                                     GetType(ListView).GetMethod("OnItemActivate", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(list, New Object() {EventArgs.Empty})
+                                     Dim vouchers As Form = main.MdiChildren.Last(Function(f) f.GetType().Name = "frmEditVouchers")
+                                     Dim view As DevExpress.XtraGrid.Views.Grid.GridView = CType(Field(vouchers, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
+                                     Dim rows As DataTable = CType(CType(vouchers.Controls.Find("grd", True).Single(), DataGridView).DataSource, DataTable)
+                                     view.FocusedRowHandle = rows.Rows.IndexOf(rows.Select("VouchersID = " & id).Single())
+                                     GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(vouchers.Controls.Find("grd", True).Single(), New Object() {EventArgs.Empty})
+                                     vouchers.Close()
+                                     Return main.MdiChildren.Last(Function(f) f.GetType().Name = "frmVouchers" AndAlso Not f.IsDisposed)
+                                 End Function
+                     Dim opened As Form = drill()
+                     Assert.Equal("Tenant L", Grid(opened)(1, 3).Text)
+                     VoucherEntryTests.Enter(opened, 1, 9, "260")
+                     VoucherEntryTests.Enter(opened, 2, 8, "260")
+                     Press(opened, Keys.Control Or Keys.A)
+                     opened.Close()
+                     Assert.Equal({260D, 260D}, db.Query("HomeCo", lines).Rows.Cast(Of DataRow)().Select(Function(r) CDec(r(0))).ToArray())
+                     Assert.Equal(id, CInt(db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Narration = 'Drilled receipt'").Rows(0)(0)))
+
+                     opened = drill()
+                     Answering(Sub(box) Click(box, "Yes"), Sub() CType(Field(opened, "btnDelete"), Button).PerformClick())
+                 End Sub)
+        Assert.Equal(0, db.Query("HomeCo", lines).Rows.Count)
+        Assert.Equal(0, db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Narration = 'Drilled receipt'").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub AFileAttachedToAVoucherIsKeptUnderItAndShownWhenItIsReopened()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Landlord A')", "INSERT INTO LEDGER (Name) VALUES ('Bank A')")
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "lease-" & Guid.NewGuid().ToString("N") & ".txt")
+        IO.File.WriteAllText(file, "lease")
+        Dim shown As String = Nothing
+        WithMain(Sub(main)
+                     Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Payment")
+                     voucher.Controls.Find("txt_Narration", True).Single().Text = "Attached payment"
+                     VoucherEntryTests.Enter(voucher, 1, 3, "Landlord A")
+                     VoucherEntryTests.Enter(voucher, 1, 8, "900")
+                     VoucherEntryTests.Enter(voucher, 2, 3, "Bank A")
+                     VoucherEntryTests.Enter(voucher, 2, 9, "900")
+                     Press(voucher, Keys.Control Or Keys.A)
+                     CType(Field(voucher, "btnPrev"), Button).PerformClick()
+                     Answering(Sub(f)
+                                   If f.GetType().Name = "frmAttachments" Then
+                                       Dim g As GridExtensions.DataEntryGrid = CType(Field(f, "grd"), GridExtensions.DataEntryGrid)
+                                       g(1, 2).Text = file
+                                       g(1, 3).Text = "Lease"
+                                       f.BeginInvoke(New Action(AddressOf CType(Field(f, "btn_OK"), Button).PerformClick))
+                                   Else
+                                       Click(f, "Yes")
+                                   End If
+                               End Sub, Sub() CType(Field(voucher, "btnAttachments"), Button).PerformClick())
+                     Answering(Sub(f)
+                                   shown = CType(Field(f, "grd"), GridExtensions.DataEntryGrid)(1, 2).Text
+                                   f.Close()
+                               End Sub, Sub() CType(Field(voucher, "btnAttachments"), Button).PerformClick())
+                 End Sub)
+        Assert.Equal(file, shown)
+        Assert.Equal(IO.Path.GetFileName(file) & " Lease", db.Query("HomeCo", "SELECT a.FILENAME, a.DESCRIPTION FROM ATTACHMENTS a INNER JOIN Vouchers v ON v.Guid = a.GUID WHERE v.Narration = 'Attached payment'").Rows.Cast(Of DataRow)().Select(Function(r) r(0) & " " & r(1)).Single())
+    End Sub
+End Class
