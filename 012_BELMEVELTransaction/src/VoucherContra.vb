@@ -18,28 +18,33 @@ Friend Class VoucherContra
     ''' both take the currency.
     ''' </summary>
     Private Function GetQueryForFirstCrLedgerCombo(ByVal CurrencyID As Integer) As DataTable
+        Return GetLedgers(False, CashBankGroups)
     End Function
     Private Function GetQueryForFirstDrLedgerCombo(ByVal CurrencyID As Integer) As DataTable
+        Return GetLedgers(False, CashBankGroups)
     End Function
     ''' <summary>
     ''' When iRow and CurrencyID are left out they come in as 0, which looks the same as an
     ''' explicit 0.
     ''' </summary>
     Public Function GetDataForFirstLedgerCombo(ByVal sDrCr As String, Optional ByVal iRow As Integer = 0, Optional ByVal CurrencyID As Integer = 0) As DataTable Implements IVoucherDataProvider.GetDataForFirstLedgerCombo
-
+        If sDrCr = "Dr" Then Return GetQueryForFirstDrLedgerCombo(CurrencyID)
+        Return GetQueryForFirstCrLedgerCombo(CurrencyID)
     End Function
 #End Region
 
 #Region "Ledger combo -  second row   -   credit"
     Public Function GetDataForSecondLedgerCombo(ByVal sDrCr As String, Optional ByVal iRow As Integer = 0, Optional ByVal CurrencyID As Integer = 0) As DataTable Implements IVoucherDataProvider.GetDataForSecondLedgerCombo
-
+        Return GetDataForFirstLedgerCombo(sDrCr, iRow, CurrencyID)
     End Function
 #End Region
 
     Public Function IsFirstEntryDr() As Boolean Implements IVoucherDataProvider.IsFirstEntryDr
+        Return True
     End Function
 
     Public Function IsSecondRowDrCrFixed() As Boolean Implements IVoucherDataProvider.IsSecondRowDrCrFixed
+        Return True
     End Function
     ''' <summary>
     ''' Color is a structure, so these never return Nothing; its default value is Color.Empty.

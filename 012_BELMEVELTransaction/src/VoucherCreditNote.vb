@@ -18,14 +18,18 @@ Friend Class VoucherCreditNote
     ''' side takes iRow.
     ''' </summary>
     Private Function GetQueryForFirstCrLedgerCombo(ByVal irow As Integer, ByVal CurrencyID As Integer) As DataTable
+        Return GetLedgers(True, SalesGroups)
     End Function
     Private Function GetQueryForFirstDrLedgerCombo(ByVal CurrencyID As Integer) As DataTable
+        Return GetLedgers(False, SalesGroups)
     End Function
 
     Public Function IsFirstEntryDr() As Boolean Implements IVoucherDataProvider.IsFirstEntryDr
+        Return False
     End Function
 
     Public Function IsSecondRowDrCrFixed() As Boolean Implements IVoucherDataProvider.IsSecondRowDrCrFixed
+        Return True
     End Function
     ''' <summary>
     ''' Color is a structure, so Color.Empty rather than Nothing is the default result.
@@ -51,11 +55,12 @@ Friend Class VoucherCreditNote
     ''' Omitted iRow and CurrencyID arrive as 0.
     ''' </summary>
     Public Function GetDataForFirstLedgerCombo(ByVal sDrCr As String, Optional ByVal iRow As Integer = 0, Optional ByVal CurrencyID As Integer = 0) As DataTable Implements IVoucherDataProvider.GetDataForFirstLedgerCombo
-
+        If sDrCr = "Dr" Then Return GetQueryForFirstDrLedgerCombo(CurrencyID)
+        Return GetQueryForFirstCrLedgerCombo(iRow, CurrencyID)
     End Function
 
     Public Function GetDataForSecondLedgerCombo(ByVal sDrCr As String, Optional ByVal iRow As Integer = 0, Optional ByVal CurrencyID As Integer = 0) As DataTable Implements IVoucherDataProvider.GetDataForSecondLedgerCombo
-
+        Return GetDataForFirstLedgerCombo(sDrCr, iRow, CurrencyID)
     End Function
 #End Region
 

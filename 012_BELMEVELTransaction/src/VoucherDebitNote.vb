@@ -14,18 +14,22 @@ Friend Class VoucherDebitNote
     Public ReadOnly Property StartRow As Integer = 1 Implements IVoucherDataProvider.StartRow
 #Region "First ledger combo -  first row   -   debit"
     Private Function GetQueryForFirstCrLedgerCombo(ByVal CurrencyID As Integer) As DataTable
+        Return GetLedgers(False, PurchaseGroups)
     End Function
     ''' <summary>
     ''' Here only the Dr lookup takes iRow, so its list can vary by grid row; the Cr lookup
     ''' takes the currency alone.
     ''' </summary>
     Private Function GetQueryForFirstDrLedgerCombo(ByVal iRow As Integer, ByVal currencyID As Integer) As DataTable
+        Return GetLedgers(True, PurchaseGroups)
     End Function
 
     Public Function IsFirstEntryDr() As Boolean Implements IVoucherDataProvider.IsFirstEntryDr
+        Return True
     End Function
 
     Public Function IsSecondRowDrCrFixed() As Boolean Implements IVoucherDataProvider.IsSecondRowDrCrFixed
+        Return True
     End Function
 
     ''' <summary>
@@ -52,11 +56,12 @@ Friend Class VoucherDebitNote
     ''' iRow and CurrencyID come in as 0 when the caller omits them.
     ''' </summary>
     Public Function GetDataForFirstLedgerCombo(ByVal sDrCr As String, Optional ByVal iRow As Integer = 0, Optional ByVal CurrencyID As Integer = 0) As DataTable Implements IVoucherDataProvider.GetDataForFirstLedgerCombo
-
+        If sDrCr = "Dr" Then Return GetQueryForFirstDrLedgerCombo(iRow, CurrencyID)
+        Return GetQueryForFirstCrLedgerCombo(CurrencyID)
     End Function
 
     Public Function GetDataForSecondLedgerCombo(ByVal sDrCr As String, Optional ByVal iRow As Integer = 0, Optional ByVal CurrencyID As Integer = 0) As DataTable Implements IVoucherDataProvider.GetDataForSecondLedgerCombo
-
+        Return GetDataForFirstLedgerCombo(sDrCr, iRow, CurrencyID)
     End Function
 #End Region
 

@@ -19,6 +19,12 @@ Friend Class VoucherFactory
         Select Case msVoucherTypeAbbr
             Case Global.BELMEVEL.VoucherType.Abbr.Payment : Return New VoucherPayment
             Case Global.BELMEVEL.VoucherType.Abbr.Receipt : Return New VoucherReceipt
+            Case Global.BELMEVEL.VoucherType.Abbr.Contra : Return New VoucherContra
+            Case Global.BELMEVEL.VoucherType.Abbr.Sales : Return New VoucherSales
+            Case Global.BELMEVEL.VoucherType.Abbr.Purchase : Return New VoucherPurchase
+            Case Global.BELMEVEL.VoucherType.Abbr.Credit_Note : Return New VoucherCreditNote
+            Case Global.BELMEVEL.VoucherType.Abbr.Debit_Note : Return New VoucherDebitNote
+            Case Global.BELMEVEL.VoucherType.Abbr.Memorandum : Return New VoucherMemo
             Case Else : Return New VoucherJournal(msVoucherTypeAbbr)
         End Select
     End Function
@@ -49,8 +55,21 @@ Friend MustInherit Class BaseVoucherDataProvider
     ''' </summary>
     Protected bIsSingleEntryMode As Boolean
 
-    ''' <summary>Guess: the ledgers a voucher's entry lists (the company schema has no cash/bank groups to narrow it).</summary>
+    ''' <summary>Every ledger (a memo's entry lists them all).</summary>
     Protected Const LedgerListQuery As String = "SELECT ID, Name FROM LEDGER ORDER BY Name"
+
+    ''' <summary>The groups of cash and bank ledgers (a payment's and a receipt's account, a contra's both sides).</summary>
+    Protected Shared ReadOnly CashBankGroups As String() = {"Cash-in-hand", "Bank Accounts", "Bank OD A/c"}
+    ''' <summary>The groups of a sales voucher's (and a credit note's) sales and tax ledgers.</summary>
+    Protected Shared ReadOnly SalesGroups As String() = {"Sales Accounts", "Duties & Taxes"}
+    ''' <summary>The groups of a purchase voucher's (and a debit note's) purchase and tax ledgers.</summary>
+    Protected Shared ReadOnly PurchaseGroups As String() = {"Purchase Accounts", "Duties & Taxes"}
+
+    ''' <summary>The ledgers (ID, Name) under the groups named or their sub-groups; with others, every other ledger.</summary>
+    Protected Function GetLedgers(ByVal others As Boolean, ByVal groups As String()) As DataTable
+        Dim names As String = String.Join(", ", groups.Select(Function(g, i) "@p" & i))
+        Return New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT ID, Name FROM LEDGER WHERE " & If(others, "NOT ", "") & "COALESCE(ParentID, 0) IN (SELECT GroupID FROM [Group] WHERE Name IN (" & names & ") OR ParentID IN (SELECT GroupID FROM [Group] WHERE Name IN (" & names & "))) ORDER BY Name", groups)
+    End Function
 
     Protected Function GetEndOfListQuery() As String
 
@@ -82,11 +101,11 @@ Friend Class VoucherPayment
     Private nvc As Hashtable
 
     Private Function GetQueryForFirstCrLedgerCombo(ByVal CurrencyID) As DataTable
-        Return GetDataTable(LedgerListQuery)
+        Return GetLedgers(False, CashBankGroups)
     End Function
 
     Private Function GetQueryForFirstDrLedgerCombo(ByVal currencyid) As DataTable
-        Return GetDataTable(LedgerListQuery)
+        Return GetLedgers(True, CashBankGroups)
     End Function
 
     ''' <summary>
@@ -147,11 +166,11 @@ Friend Class VoucherReceipt
     Public ReadOnly Property StartRow As Integer = 1 Implements IVoucherDataProvider.StartRow
 
     Private Function GetQueryForFirstCrLedgerCombo(ByVal CurrencyID As Integer) As DataTable
-        Return GetDataTable(LedgerListQuery)
+        Return GetLedgers(True, CashBankGroups)
     End Function
 
     Private Function GetQueryForFirstDrLedgerCombo(ByVal CurrencyID As Integer) As DataTable
-        Return GetDataTable(LedgerListQuery)
+        Return GetLedgers(False, CashBankGroups)
     End Function
 
     Public Function GetDataForFirstLedgerCombo(ByVal sDrCr As String, Optional ByVal iRow As Integer = 0, Optional ByVal CurrencyID As Integer = 0) As DataTable Implements IVoucherDataProvider.GetDataForFirstLedgerCombo
@@ -167,7 +186,7 @@ Friend Class VoucherReceipt
     End Function
 
     Public Function IsFirstEntryDr() As Boolean Implements IVoucherDataProvider.IsFirstEntryDr
-
+        Return False
     End Function
 
     Public Function IsSecondRowDrCrFixed() As Boolean Implements IVoucherDataProvider.IsSecondRowDrCrFixed

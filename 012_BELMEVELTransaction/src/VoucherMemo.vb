@@ -16,19 +16,23 @@ Friend Class VoucherMemo
     ''' currency.
     ''' </summary>
     Private Function GetQueryForFirstDrLedgerCombo() As DataTable
+        Return GetDataTable(LedgerListQuery)
     End Function
     ''' <summary>
     ''' iRow and CurrencyID default to 0 when omitted, the same as an explicit 0.
     ''' </summary>
     Public Function GetDataForFirstLedgerCombo(ByVal sDrCr As String, Optional ByVal iRow As Integer = 0, Optional ByVal CurrencyID As Integer = 0) As DataTable Implements IVoucherDataProvider.GetDataForFirstLedgerCombo
+        Return GetQueryForFirstDrLedgerCombo()
     End Function
 #End Region
 
 #Region "Ledger combo -  second row   -   credit"
     Public Function GetDataForSecondLedgerCombo(ByVal sDrCr As String, Optional ByVal iRow As Integer = 0, Optional ByVal CurrencyID As Integer = 0) As DataTable Implements IVoucherDataProvider.GetDataForSecondLedgerCombo
+        Return GetQueryForFirstDrLedgerCombo()
     End Function
 #End Region
     Public Function IsFirstEntryDr() As Boolean Implements IVoucherDataProvider.IsFirstEntryDr
+        Return True
     End Function
 
     Public Function IsSecondRowDrCrFixed() As Boolean Implements IVoucherDataProvider.IsSecondRowDrCrFixed

@@ -14,8 +14,10 @@ Friend Class VoucherPurchase
 #Region "Properties"
 
     Public Function IsFirstEntryDr() As Boolean Implements IVoucherDataProvider.IsFirstEntryDr
+        Return False
     End Function
     Public Function IsSecondRowDrCrFixed() As Boolean Implements IVoucherDataProvider.IsSecondRowDrCrFixed
+        Return True
     End Function
     ''' <summary>
     ''' Color is a structure, so the default result is Color.Empty, not Nothing.
@@ -43,10 +45,10 @@ Friend Class VoucherPurchase
     ''' Omitted iRow and CurrencyID arrive as 0, the same as passing 0.
     ''' </summary>
     Public Function GetDataForFirstLedgerCombo(ByVal sDrCr As String, Optional ByVal iRow As Integer = 0, Optional ByVal CurrencyID As Integer = 0) As DataTable Implements IVoucherDataProvider.GetDataForFirstLedgerCombo
-
+        Return GetLedgers(sDrCr <> "Dr", PurchaseGroups)
     End Function
 
     Public Function GetDataForSecondLedgerCombo(ByVal sDrCr As String, Optional ByVal iRow As Integer = 0, Optional ByVal CurrencyID As Integer = 0) As DataTable Implements IVoucherDataProvider.GetDataForSecondLedgerCombo
-
+        Return GetDataForFirstLedgerCombo(sDrCr, iRow, CurrencyID)
     End Function
 End Class

@@ -15,15 +15,17 @@ Friend Class VoucherSales
     ''' iRow and CurrencyID default to 0, the same as an explicit 0.
     ''' </summary>
     Public Function GetDataForFirstLedgerCombo(ByVal sDrCr As String, Optional ByVal iRow As Integer = 0, Optional ByVal CurrencyID As Integer = 0) As DataTable Implements IVoucherDataProvider.GetDataForFirstLedgerCombo
-
+        Return GetLedgers(sDrCr <> "Cr", SalesGroups)
     End Function
     Public Function GetDataForSecondLedgerCombo(ByVal sDrCr As String, Optional ByVal iRow As Integer = 0, Optional ByVal CurrencyID As Integer = 0) As DataTable Implements IVoucherDataProvider.GetDataForSecondLedgerCombo
-
+        Return GetDataForFirstLedgerCombo(sDrCr, iRow, CurrencyID)
     End Function
 #Region "Properties"
     Public Function IsFirstEntryDr() As Boolean Implements IVoucherDataProvider.IsFirstEntryDr
+        Return True
     End Function
     Public Function IsSecondRowDrCrFixed() As Boolean Implements IVoucherDataProvider.IsSecondRowDrCrFixed
+        Return True
     End Function
     ''' <summary>
     ''' Color is a structure; its default is Color.Empty, never Nothing.

@@ -745,8 +745,15 @@ Public Class frmVoucher
     Private Sub SetProjectID()
     End Sub
 
+    ''' <summary>A new voucher object of the class of the type's kind (Payment, Contra, SalesVoucher, CreditNote, Memorandum...).</summary>
     Private Sub GetVoucherObject()
-        voucher = CType(Activator.CreateInstance(If(GetType(GeneralVoucher).Assembly.GetType("DRADEREL." & Text), GetType(GeneralVoucher))), GeneralVoucher)
+        Dim entity As Type = Nothing
+        For Each name As String In New String() {Kind.Replace(" ", ""), Kind.Replace(" ", "") & "Voucher"}
+            entity = GetType(GeneralVoucher).Assembly.GetType("DRADEREL." & name)
+            If entity IsNot Nothing AndAlso GetType(GeneralVoucher).IsAssignableFrom(entity) Then Exit For
+            entity = Nothing
+        Next
+        voucher = CType(Activator.CreateInstance(If(entity, GetType(GeneralVoucher))), GeneralVoucher)
     End Sub
 
     Private Shared Function GetVoucherTypeID(ByVal VouchersID As Integer) As Integer
@@ -931,10 +938,16 @@ Public Class frmVoucher
     End Sub
 
 
+    ''' <summary>The kind of the voucher type (its primary voucher type: Payment, Sales, Credit Note...).</summary>
+    Private Kind As String
+
     Private Sub OnVoucherTypeChange()
-        ' The gallery names the type (VoucherType.Name); its abbreviation is 004's constant of that name.
-        Dim abbr As System.Reflection.FieldInfo = GetType(Global.BELMEVEL.VoucherType.Abbr).GetField(Text.Replace(" ", "_"))
-        VDP = New VoucherFactory(If(abbr Is Nothing, Text, CStr(abbr.GetValue(Nothing)))).CreateDataProvider()
+        Dim type As DataTable = New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT t.Name, p.Primary_VoucherType FROM VoucherType t LEFT JOIN tblPrimaryVoucherType p ON p.PkPrimaryID = t.TypeOfVoucher WHERE t.VoucherType_Id = @p0", VoucherTypeID)
+        If type.Rows.Count > 0 AndAlso Text = String.Empty Then Text = CheckNullString(type.Rows(0)("Name"))
+        Kind = If(type.Rows.Count > 0 AndAlso Not IsDBNull(type.Rows(0)(1)), CStr(type.Rows(0)(1)), Text)
+        ' The kind's abbreviation is 004's constant of that name.
+        Dim abbr As System.Reflection.FieldInfo = GetType(Global.BELMEVEL.VoucherType.Abbr).GetField(Kind.Replace(" ", "_"))
+        VDP = New VoucherFactory(If(abbr Is Nothing, Kind, CStr(abbr.GetValue(Nothing)))).CreateDataProvider()
         lbl_VoucherTypeName.Text = Text
     End Sub
     Private Sub VisibleNameOnReceipt()

@@ -37,7 +37,7 @@ Public Class VoucherEntryTests
 
     <Fact>
     Public Sub APaymentEnteredInTheVoucherWindowIsSavedWithItsDebitAndCreditLines()
-        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Electricity')", "INSERT INTO LEDGER (Name) VALUES ('Cash')")
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Electricity')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Cash', 210)")
         Dim companies As New BELMEVEL.CompanyCollection
         companies.OpenCompany("HomeCo", True)
         Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)

@@ -56,15 +56,61 @@ Public Class VoucherJobsTests
     End Function
 
     <Fact>
+    Public Sub EachVoucherTypeIsSavedAsItsKindWithItsNumberAndItsParty()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Kind Cash', 210), ('Kind Bank', 220), ('Kind Sales', 230), ('Kind Purchases', 240), ('Kind Expense', 280)",
+                   "INSERT INTO LEDGER (Name) VALUES ('Kind Party')")
+        Dim entries As String(,) = {{"Payment", "Kind Expense", "Kind Cash", "Payment"}, {"Receipt", "Kind Party", "Kind Bank", "Receipt"}, {"Contra", "Kind Bank", "Kind Cash", "Contra"},
+                                    {"Journal", "Kind Expense", "Kind Party", "Journal"}, {"Sales", "Kind Party", "Kind Sales", "SalesVoucher"}, {"Purchase", "Kind Party", "Kind Purchases", "PurchaseVoucher"},
+                                    {"Credit Note", "Kind Party", "Kind Sales", "CreditNote"}, {"Debit Note", "Kind Party", "Kind Purchases", "DebitNote"}, {"Memo", "Kind Expense", "Kind Party", "Memorandum"}}
+        Dim shown As New List(Of String)
+        WithMain(Sub(main)
+                     For i As Integer = 0 To entries.GetUpperBound(0)
+                         Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, entries(i, 0))
+                         voucher.Controls.Find("DTP_VoucherDate", True).Single().Text = Date.Today.ToString("dd/MM/yyyy")
+                         voucher.Controls.Find("txt_Narration", True).Single().Text = "Kind " & entries(i, 0)
+                         Dim firstDr As Boolean = Grid(voucher)(1, 2).Text = "Dr"
+                         VoucherEntryTests.Enter(voucher, 1, 3, entries(i, 1))
+                         VoucherEntryTests.Enter(voucher, 1, If(firstDr, 8, 9), "70")
+                         VoucherEntryTests.Enter(voucher, 2, 3, entries(i, 2))
+                         VoucherEntryTests.Enter(voucher, 2, If(firstDr, 9, 8), "70")
+                         shown.Add(voucher.Controls.Find("txtVoucherNo", True).Single().Text)
+                         Press(voucher, Keys.Control Or Keys.A)
+                         voucher.Close()
+                     Next
+                 End Sub)
+        For i As Integer = 0 To entries.GetUpperBound(0)
+            Dim row As DataRow = db.Query("HomeCo", "SELECT v.EntityType, v.VoucherNumber, v.PartyName, t.Name FROM Vouchers v INNER JOIN VoucherType t ON t.VoucherType_Id = v.VoucherTypesID WHERE v.Narration = 'Kind " & entries(i, 0) & "'").Rows(0)
+            Assert.NotEqual("", shown(i))
+            Assert.Equal(String.Join("|", entries(i, 3), shown(i), entries(i, 1), entries(i, 0)), String.Join("|", row(0), row(1), row(2), row(3)))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub APaymentsCreditLineTakesOnlyACashOrBankLedger()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Supplier P')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Petty Cash P', 210)")
+        WithMain(Sub(main)
+                     Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Payment")
+                     Dim g As GridExtensions.DataEntryGrid = Grid(voucher)
+                     g.CurrentCell.MoveTo(2, 3)
+                     g.CurrentCell.StartEdit()
+                     g.Controls.OfType(Of TextBox)().Single().Text = "Supplier P"
+                     Assert.False(g.CurrentCell.ConfirmChanges())
+                     g.Controls.OfType(Of TextBox)().Single().Text = "Petty Cash P"
+                     Assert.True(g.CurrentCell.ConfirmChanges())
+                 End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ANewVoucherIsNumberedByItsPlaceInItsTypeSinceTheRestartBetweenPrefixAndSuffix()
-        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Vendor DN')", "INSERT INTO LEDGER (Name) VALUES ('Returns DN')",
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Vendor DN')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Returns DN', 240)",
                    "INSERT INTO VoucherPrefix (VTypeID, Particulars) VALUES (8, 'DN/')", "INSERT INTO VoucherSuffix (VTypeID, Particulars) VALUES (8, '/26')",
                    "INSERT INTO VoucherRestartNumbering (VTypeID, RestartFrom, Particulars, StartingNo) VALUES (8, '2026-12-01', 'Additional', 'auto')",
-                   "INSERT INTO Vouchers (EntityType, VoucherTypesID, VoucherNumber, VoucherDate) VALUES ('DebitNote', 8, 'DN/7/26', '2026-11-20')")
+                   "INSERT INTO Vouchers (EntityType, VoucherTypesID, VoucherNumber, VoucherDate, Narration) VALUES ('DebitNote', 8, 'DN/7/26', '2026-11-20', 'Numbered DN')")
         WithMain(Sub(main)
                      Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Debit Note")
                      For Each day As String In New String() {"10/12/2026", "05/12/2026"}
                          voucher.Controls.Find("DTP_VoucherDate", True).Single().Text = day
+                         voucher.Controls.Find("txt_Narration", True).Single().Text = "Numbered DN"
                          VoucherEntryTests.Enter(voucher, 1, 3, "Vendor DN")
                          VoucherEntryTests.Enter(voucher, 1, 8, "40")
                          VoucherEntryTests.Enter(voucher, 2, 3, "Returns DN")
@@ -72,7 +118,7 @@ Public Class VoucherJobsTests
                          Press(voucher, Keys.Control Or Keys.A)
                      Next
                  End Sub)
-        Dim numbers As String() = db.Query("HomeCo", "SELECT VoucherDate, VoucherNumber, PartyName FROM Vouchers WHERE VoucherTypesID = 8 ORDER BY VoucherDate").Rows.Cast(Of DataRow)().Select(Function(r) String.Format("{0:MM-dd} {1} {2}", CDate(r(0)), r(1), r(2))).ToArray()
+        Dim numbers As String() = db.Query("HomeCo", "SELECT VoucherDate, VoucherNumber, PartyName FROM Vouchers WHERE Narration = 'Numbered DN' ORDER BY VoucherDate").Rows.Cast(Of DataRow)().Select(Function(r) String.Format("{0:MM-dd} {1} {2}", CDate(r(0)), r(1), r(2))).ToArray()
         Assert.Equal(New String() {"11-20 DN/7/26 ", "12-05 DN/1/26 Vendor DN", "12-10 DN/2/26 Vendor DN"}, numbers)
     End Sub
 
@@ -96,7 +142,7 @@ Public Class VoucherJobsTests
 
     <Fact>
     Public Sub AVoucherDrilledIntoFromTheVoucherListIsAlteredAndDeleted()
-        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Tenant L')", "INSERT INTO LEDGER (Name) VALUES ('Cash L')")
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Tenant L')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Cash L', 210)")
         Const lines As String = "SELECT a.Amount FROM Vouchers v INNER JOIN AccountingAllocations a ON a.VouchersID = v.VouchersID WHERE v.Narration = 'Drilled receipt'"
         WithMain(Sub(main)
                      Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Receipt")
@@ -138,7 +184,7 @@ Public Class VoucherJobsTests
 
     <Fact>
     Public Sub AFileAttachedToAVoucherIsKeptUnderItAndShownWhenItIsReopened()
-        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Landlord A')", "INSERT INTO LEDGER (Name) VALUES ('Bank A')")
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Landlord A')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Bank A', 220)")
         Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "lease-" & Guid.NewGuid().ToString("N") & ".txt")
         IO.File.WriteAllText(file, "lease")
         Dim shown As String = Nothing
