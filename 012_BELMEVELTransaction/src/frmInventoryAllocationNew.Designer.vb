@@ -34,6 +34,7 @@ Partial Class frmInventoryAllocationNew
         Me.lbl_Amount = New System.Windows.Forms.Label
         Me.lbl_BilledQuantity = New System.Windows.Forms.Label
         Me.lbl_ActualQuantity = New System.Windows.Forms.Label
+        Me.grd = New GridExtensions.DataEntryGrid
         Me.SuspendLayout()
         resources.ApplyResources(Me.XTraTabPage1, "XTraTabPage1")
         '
@@ -92,6 +93,13 @@ Partial Class frmInventoryAllocationNew
         'frmInventoryAllocationNew
         '
         resources.ApplyResources(Me, "$this")
+        Me.grd.Name = "grd"
+        Me.grd.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Controls.Add(Me.grd)
+        Me.grd.BringToFront()
+        Me.lbl_AccountName.Dock = System.Windows.Forms.DockStyle.Left
+        Me.lbl_Amount.Dock = System.Windows.Forms.DockStyle.Right
+        Me.ClientSize = New System.Drawing.Size(560, 300)
         Me.Name = "frmInventoryAllocationNew"
         Me.pnl_Footer.ResumeLayout(False)
         Me.ResumeLayout(False)

@@ -20,7 +20,13 @@ Imports GridExtensions
 Public Class frmInventoryAllocationNew : Inherits XtraBaseDialog : Implements IInventoryAllocation
 
 #Region " Private Variables "
-
+    ''' <summary>The item lines' columns: the stock item, its quantity, rate and amount.</summary>
+    Private Enum eCol
+        Item = 1
+        Quantity = 2
+        Rate = 3
+        Amount = 4
+    End Enum
 #End Region
 
 #Region " Constructor "
@@ -44,22 +50,35 @@ Public Class frmInventoryAllocationNew : Inherits XtraBaseDialog : Implements II
     Private Sub grd_CurrentCellActivated(ByVal sender As Object, ByVal e As System.EventArgs) Handles grd.CurrentCellActivated
     End Sub
     Private Sub grd_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grd.KeyDown
+        grd_CurrentCellKeyDown(sender, e)
     End Sub
     ''' <summary>
     ''' rowIndex, colIndex and Cancel are passed by reference, so values assigned here reach the
     ''' code that raised the event.
     ''' </summary>
     Private Sub grd_ValidateCell(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean) Handles grd.ValidateCell
+        Cancel = Not ValidateGrid(rowIndex, colIndex, value, ID)
     End Sub
     Private Sub grd_ValidateCellOnLostFocus(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer) Handles grd.ValidateCellOnLostFocus
     End Sub
     Private Sub grd_CurrentCellAltKeyDown(ByVal sender As Object, ByVal keyCode As System.Windows.Forms.Keys) Handles grd.CurrentCellAltKeyDown
     End Sub
+    ''' <summary>Ctrl+A accepts the item lines; Esc leaves them as they were.</summary>
     Private Sub grd_CurrentCellKeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles grd.CurrentCellKeyDown
+        If e.KeyData = (Keys.Control Or Keys.A) Then
+            e.Handled = True
+            AcceptData()
+        ElseIf e.KeyData = Keys.Escape Then
+            e.Handled = True
+            DialogResult = DialogResult.Cancel
+        End If
     End Sub
     Private Sub frmInventoryAllocationNew_Accept(ByVal sender As Object, ByRef e As System.ComponentModel.CancelEventArgs) Handles MyBase.Accept
+        e.Cancel = Not AcceptScreen()
     End Sub
     Private Sub frmInventoryAllocationNew_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GridLoad()
+        SetData()
     End Sub
     ''' <summary>
     ''' Windows Forms raises Closing before FormClosing with the same arguments, so a Cancel set
@@ -72,7 +91,16 @@ Public Class frmInventoryAllocationNew : Inherits XtraBaseDialog : Implements II
 #End Region
 
 #Region " Form Methods "
+    ''' <summary>The item lines (those with an item) become the line's inventory allocations.</summary>
     Private Function AcceptScreen() As Boolean
+        If Not grd.SaveGrid() Then Return False
+        Dim items As InventoryAllocations = CType(Parameters.AA.List_InventoryAllocations, InventoryAllocations)
+        items.Clear()
+        For r As Integer = 1 To grd.RowCount
+            Dim IA As InventoryAllocation = GetInventoryAllocationObject(r)
+            If IA IsNot Nothing Then items.Add(IA)
+        Next
+        Return True
     End Function
 
     Protected Overrides Sub AfterMasterSave2(ByVal e As BELMEVEL.MasterSaveEventArgs)
@@ -105,17 +133,44 @@ Public Class frmInventoryAllocationNew : Inherits XtraBaseDialog : Implements II
     Private Function FillDefault_PriceListRate(ByVal IA As InventoryAllocation) As Decimal
     End Function
     Private Function GetInventoryAllocationObject(ByVal iRow As Integer) As InventoryAllocation
+        If grd(iRow, eCol.Item).Tag Is Nothing Then Return Nothing
+        Dim quantity As Decimal = grd.GetDecimal(iRow, eCol.Quantity)
+        Return New InventoryAllocation With {.ID = iRow, .LedgerID = Parameters.AA.LedgerID, .StockItemID = CInt(grd(iRow, eCol.Item).Tag), .StockItemName = grd(iRow, eCol.Item).Text,
+                                             .Quantity = quantity, .ActualQuantity = quantity, .BilledQuantity = quantity, .Rate = grd.GetDecimal(iRow, eCol.Rate), .Amount = grd.GetDecimal(iRow, eCol.Amount), .IsDeemedPositive = Parameters.AA.IsDeemedPositive}
     End Function
+    ''' <summary>The stock items (ID, Name).</summary>
     Private Function GetStockItemDataTable() As DataTable
+        Return New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT ID, Name FROM tblStockItem ORDER BY Name")
     End Function
     Private Sub GridLoad()
-
+        Text = "Inventory Allocations"
+        grd.ColCount = eCol.Amount
+        grd.SetHeaderName(eCol.Item, "Name of Item")
+        grd.SetHeaderName(eCol.Quantity, "Quantity")
+        grd.SetHeaderName(eCol.Rate, "Rate")
+        grd.SetHeaderName(eCol.Amount, "Amount")
+        grd.SetColumnWidth(eCol.Item, 250)
+        grd.RowCount = 1
     End Sub
     Private Sub RemoveRows(ByVal rowIndex As Integer)
     End Sub
     Private Sub RemoveRows(ByVal rowIndex As Integer, ByVal TypeOfRow As String)
     End Sub
+    ''' <summary>Shows the line's ledger and its inventory allocations (Parameters.AA), one row each, and an empty row.</summary>
     Public Sub SetData() Implements IInventoryAllocation.SetData
+        lbl_AccountName.Text = Parameters.AA.LedgerName
+        Dim items As DataTable = GetStockItemDataTable()
+        grd.RowCount = Parameters.AA.List_InventoryAllocations.Count + 1
+        Dim r As Integer = 0
+        For Each IA As InventoryAllocation In Parameters.AA.List_InventoryAllocations
+            r += 1
+            grd(r, eCol.Item).Tag = IA.StockItemID
+            grd(r, eCol.Item).Text = items.Select("ID = " & IA.StockItemID).Select(Function(i) CStr(i("Name"))).FirstOrDefault()
+            grd.SetText(r, eCol.Quantity, IA.Quantity.ToString("0.##"))
+            grd.SetText(r, eCol.Rate, IA.Rate.ToString("0.##"))
+            grd.SetText(r, eCol.Amount, IA.Amount.ToString("0.##"))
+        Next
+        UpdateItemDataTable()
     End Sub
     ''' <summary>
     ''' IA is optional and defaults to Nothing.
@@ -127,7 +182,13 @@ Public Class frmInventoryAllocationNew : Inherits XtraBaseDialog : Implements II
     ''' </summary>
     Private Sub StyleOnlyDisplay(ByVal iFromRow As Integer, Optional ByVal iToRow As Integer = 0)
     End Sub
+    ''' <summary>Shows the total of the item lines in the footer.</summary>
     Private Sub UpdateItemDataTable()
+        Dim total As Decimal
+        For r As Integer = 1 To grd.RowCount
+            total += grd.GetDecimal(r, eCol.Amount)
+        Next
+        lbl_Amount.Text = total.ToString("N2")
     End Sub
     Private Sub UpdateItemRowsAfterCtrlEnter(ByVal rowIndex As Integer, ByVal ID As Integer)
     End Sub
@@ -135,7 +196,27 @@ Public Class frmInventoryAllocationNew : Inherits XtraBaseDialog : Implements II
     ''' rowIndex and colIndex are passed by reference, so the caller sees any cell this function
     ''' moves to.
     ''' </summary>
+    ''' <summary>
+    ''' An item must be a stock item (a new empty row follows the last one); quantity, rate and
+    ''' amount are numbers, and quantity times rate gives the amount.
+    ''' </summary>
     Public Function ValidateGrid(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal sValue As String, ByVal iID As Integer) As Boolean
+        Select Case colIndex
+            Case eCol.Item
+                Dim found As DataRow() = GetStockItemDataTable().Select("Name = '" & sValue.Replace("'", "''") & "'")
+                If found.Length = 0 AndAlso sValue <> String.Empty Then
+                    grd.Notify(Text, "No stock item of that name.", rowIndex, colIndex)
+                    Return False
+                End If
+                grd(rowIndex, eCol.Item).Tag = If(found.Length = 0, Nothing, CObj(CInt(found(0)("ID"))))
+                If found.Length > 0 AndAlso rowIndex = grd.RowCount Then grd.RowCount += 1
+            Case eCol.Quantity, eCol.Rate, eCol.Amount
+                If sValue <> String.Empty AndAlso Not IsNumeric(sValue) Then Return False
+                grd.SetText(rowIndex, colIndex, sValue)
+                If colIndex <> eCol.Amount Then grd.SetText(rowIndex, eCol.Amount, (grd.GetDecimal(rowIndex, eCol.Quantity) * grd.GetDecimal(rowIndex, eCol.Rate)).ToString("0.##"))
+                UpdateItemDataTable()
+        End Select
+        Return True
     End Function
 #End Region
 

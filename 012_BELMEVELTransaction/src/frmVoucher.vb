@@ -625,6 +625,11 @@ Public Class frmVoucher
         Dim AA As New AccountingAllocation
         AA.LedgerID = CInt(GetProperty(rowIndex, "LedgerID"))
         AA.LedgerName = grd(rowIndex, eCol.Particulars).Text
+        If GetProperty(rowIndex, "IA") IsNot Nothing Then
+            For Each IA As InventoryAllocation In CType(GetProperty(rowIndex, "IA"), InventoryAllocations).ToList()
+                AA.List_InventoryAllocations.Add(IA)
+            Next
+        End If
         AA.IsDeemedPositive = grd(rowIndex, eCol.DrCr).Text = "Dr"
         AA.Amount = grd.GetDecimal(rowIndex, If(AA.IsDeemedPositive, eCol.DebitAmt, eCol.CreditAmt))
         Return AA
@@ -654,8 +659,11 @@ Public Class frmVoucher
     Private Function GetGainLossAmount(ByVal LedgerID As Integer) As Decimal
 
     End Function
+    ''' <summary>The saved stock items of the ledger's line in the voucher.</summary>
     Private Function GetInventoryAllocationsForVoucher(ByVal iLedgerID As Integer, ByVal iVoucherID As Integer) As DRADEREL.InventoryAllocations
-
+        Dim saved As GeneralVoucher = TryCast(DRADEREL.Voucher.GetVoucher(iVoucherID), GeneralVoucher)
+        Dim AA As AccountingAllocation = If(saved Is Nothing, Nothing, saved.AccountingAllocations.FirstOrDefault(Function(a) a.LedgerID = iLedgerID))
+        Return If(AA Is Nothing, New DRADEREL.InventoryAllocations, CType(AA.List_InventoryAllocations, DRADEREL.InventoryAllocations))
     End Function
 
     Private Function GetLedgerIdAndAmount(ByVal rowIndex As Integer) As ArrayList
@@ -776,9 +784,15 @@ Public Class frmVoucher
         Return False
     End Function
 
+    ''' <summary>True for a sales ledger (Sales Accounts) in a sales voucher or credit note, or a purchase ledger (Purchase Accounts) in a purchase voucher or debit note: its line takes stock items.</summary>
     Private Function HasPurchaseSalesLedger(ByVal LedgerId As Integer, ByVal Abbr As String) As Boolean
-
-
+        Dim group As String
+        Select Case Abbr
+            Case "Sales", "Credit Note" : group = "Sales Accounts"
+            Case "Purchase", "Debit Note" : group = "Purchase Accounts"
+            Case Else : Return False
+        End Select
+        Return CInt(New Global.BELMEVEL.DBMisc().ExecuteQueryReturnField("SELECT COUNT(*) FROM LEDGER l INNER JOIN [Group] g ON g.GroupID = l.ParentID WHERE l.ID = @p0 AND (g.Name = @p1 OR g.ParentID IN (SELECT GroupID FROM [Group] WHERE Name = @p1))", LedgerId, group)) > 0
     End Function
 
     Private Function IfTotalsNotEqualThenAddNewRow(ByVal rowIndex As Integer, ByVal bFromNarrationRow As Boolean) As Boolean
@@ -895,7 +909,27 @@ Public Class frmVoucher
     Private Function IsVATSelected() As Boolean
     End Function
 
+    ''' <summary>
+    ''' The stock items of a sales or purchase ledger's line, entered in the inventory allocation
+    ''' dialog; the line keeps them and its amount becomes their total. False when the line has no
+    ''' items to take or the dialog was left.
+    ''' </summary>
     Private Function LoadInventoryAllocationForm(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal AA As AccountingAllocation) As Boolean
+        If Not HasPurchaseSalesLedger(AA.LedgerID, Kind) Then Return False
+        If AA.List_InventoryAllocations.Count = 0 AndAlso IsInEditMode Then
+            For Each IA As InventoryAllocation In GetInventoryAllocationsForVoucher(AA.LedgerID, VouchersID)
+                AA.List_InventoryAllocations.Add(IA)
+            Next
+        End If
+        Using items As IInventoryAllocation = ChildWindowFactory.GetInventoryAllocationWindow()
+            items.Parameters = New ParamInventoryAllocation With {.AA = AA, .Voucher = Document}
+            If items.ShowDialog() <> DialogResult.OK Then Return False
+        End Using
+        ExtraData(rowIndex)("IA") = AA.List_InventoryAllocations
+        grd.SetText(rowIndex, If(AA.IsDeemedPositive, eCol.DebitAmt, eCol.CreditAmt), AA.List_InventoryAllocations.Cast(Of InventoryAllocation)().Sum(Function(i) i.Amount).ToString("0.##"))
+        ShowDebitCreditTotal(rowIndex)
+        IfTotalsNotEqualThenAddNewRow(rowIndex, False)
+        Return True
     End Function
 
     Protected Overrides Sub LoadVoucher(ByVal VouchNo As Integer)
@@ -917,6 +951,7 @@ Public Class frmVoucher
             DrCrStyleRow(grd.RowCount, AA.IsDeemedPositive)
             grd(grd.RowCount, eCol.Particulars).Text = CheckNullString(New Global.BELMEVEL.DBMisc().ExecuteQueryReturnField("SELECT Name FROM LEDGER WHERE ID = @p0", AA.LedgerID))
             ExtraData(grd.RowCount) = New Hashtable From {{"LedgerID", AA.LedgerID}}
+            If AA.List_InventoryAllocations.Count > 0 Then ExtraData(grd.RowCount)("IA") = AA.List_InventoryAllocations
             grd.SetText(grd.RowCount, If(AA.IsDeemedPositive, eCol.DebitAmt, eCol.CreditAmt), AA.Amount.ToString("0.##"))
         Next
         DTP_VoucherDate.Value = v.VoucherDate
@@ -1129,6 +1164,7 @@ Public Class frmVoucher
                     Return False
                 End If
                 ExtraData(rowIndex) = If(found.Length = 0, Nothing, New Hashtable From {{"LedgerID", CInt(found(0)("ID"))}})
+                If found.Length > 0 Then LoadInventoryAllocationForm(rowIndex, colIndex, GetAccountingAllocationObject(rowIndex))
             Case eCol.DebitAmt, eCol.CreditAmt
                 If sValue <> String.Empty AndAlso Not IsNumeric(sValue) Then Return False
                 grd.SetText(rowIndex, colIndex, sValue)
