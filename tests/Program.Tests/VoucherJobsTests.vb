@@ -57,11 +57,11 @@ Public Class VoucherJobsTests
 
     <Fact>
     Public Sub EachVoucherTypeIsSavedAsItsKindWithItsNumberAndItsParty()
-        db.Execute("HomeCo", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Kind Cash', 210), ('Kind Bank', 220), ('Kind Sales', 230), ('Kind Purchases', 240), ('Kind Expense', 280)",
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Kind Cash', 210), ('Kind Bank', 220), ('Kind Tax', 140), ('Kind Expense', 280)",
                    "INSERT INTO LEDGER (Name) VALUES ('Kind Party')")
         Dim entries As String(,) = {{"Payment", "Kind Expense", "Kind Cash", "Payment"}, {"Receipt", "Kind Party", "Kind Bank", "Receipt"}, {"Contra", "Kind Bank", "Kind Cash", "Contra"},
-                                    {"Journal", "Kind Expense", "Kind Party", "Journal"}, {"Sales", "Kind Party", "Kind Sales", "SalesVoucher"}, {"Purchase", "Kind Party", "Kind Purchases", "PurchaseVoucher"},
-                                    {"Credit Note", "Kind Party", "Kind Sales", "CreditNote"}, {"Debit Note", "Kind Party", "Kind Purchases", "DebitNote"}, {"Memo", "Kind Expense", "Kind Party", "Memorandum"}}
+                                    {"Journal", "Kind Expense", "Kind Party", "Journal"}, {"Sales", "Kind Party", "Kind Tax", "SalesVoucher"}, {"Purchase", "Kind Party", "Kind Tax", "PurchaseVoucher"},
+                                    {"Credit Note", "Kind Party", "Kind Tax", "CreditNote"}, {"Debit Note", "Kind Party", "Kind Tax", "DebitNote"}, {"Memo", "Kind Expense", "Kind Party", "Memorandum"}}
         Dim shown As New List(Of String)
         WithMain(Sub(main)
                      For i As Integer = 0 To entries.GetUpperBound(0)
@@ -102,7 +102,7 @@ Public Class VoucherJobsTests
 
     <Fact>
     Public Sub ANewVoucherIsNumberedByItsPlaceInItsTypeSinceTheRestartBetweenPrefixAndSuffix()
-        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Vendor DN')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Returns DN', 240)",
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Vendor DN')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Returns DN', 140)",
                    "INSERT INTO VoucherPrefix (VTypeID, Particulars) VALUES (8, 'DN/')", "INSERT INTO VoucherSuffix (VTypeID, Particulars) VALUES (8, '/26')",
                    "INSERT INTO VoucherRestartNumbering (VTypeID, RestartFrom, Particulars, StartingNo) VALUES (8, '2026-12-01', 'Additional', 'auto')",
                    "INSERT INTO Vouchers (EntityType, VoucherTypesID, VoucherNumber, VoucherDate, Narration) VALUES ('DebitNote', 8, 'DN/7/26', '2026-11-20', 'Numbered DN')")
