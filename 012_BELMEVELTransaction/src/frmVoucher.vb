@@ -223,9 +223,15 @@ Public Class frmVoucher
     ''' cannot be told apart from passing MinValue explicitly.
     ''' </summary>
     Public Sub New(ByVal iVouchersID As Integer, ByVal bMemorizedDocument As Boolean, ByVal bDummyAddMode As Boolean, Optional ByVal MemorizeDate As DateTime = Nothing)
+        Me.New(iVouchersID)
+        IsMemorizedEntry = bMemorizedDocument
+        IsDummyAddMode = bDummyAddMode
+        If MemorizeDate <> Nothing Then StartDateTime = MemorizeDate
     End Sub
 
     Public Sub New(ByVal iVoucherTypeID As Integer, ByVal voucherDate As DateTime)
+        Me.New(iVoucherTypeID, False)
+        StartDateTime = voucherDate
     End Sub
 
     Public Sub New(ByVal iVoucherTypeID As Integer, ByVal bDummyAddMode As Boolean)
@@ -238,13 +244,22 @@ Public Class frmVoucher
     ''' first; both are plain Integers, so the compiler cannot catch one passed as the other.
     ''' </summary>
     Public Sub New(ByVal iVouchersID As Integer)
+        Me.New(GetVoucherTypeID(iVouchersID), False)
+        VouchersID = iVouchersID
     End Sub
 
     Public Sub New(ByVal v As DRADEREL.GeneralVoucher)
+        Me.New(v.VoucherTypeID, False)
+        OldVoucher = v
     End Sub
 
     Public Sub New(ByVal iVoucherTypeID As Integer, ByVal VoucherDate As DateTime, ByVal bIsSingleEntryMode As Boolean)
+        Me.New(iVoucherTypeID, VoucherDate)
+        Me.bIsSingleEntryMode = bIsSingleEntryMode
     End Sub
+
+    ''' <summary>The voucher loaded is entered as a new one (a memorized voucher recalled): no ID, the start date, the next number.</summary>
+    Private IsDummyAddMode As Boolean
 
 #End Region
 
@@ -253,7 +268,8 @@ Public Class frmVoucher
     End Sub
     Private Sub DTP_VoucherDate_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
-    Private Sub DTP_VoucherDate_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DTP_VoucherDate_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles DTP_VoucherDate.Validated
+        DisplayNewVoucherNumber()
     End Sub
 
     Private Sub txt_Narration_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
@@ -379,6 +395,7 @@ Public Class frmVoucher
     End Function
 
     Protected Overrides Sub AfterMasterSave2(ByVal e As BELMEVEL.MasterSaveEventArgs)
+        StartDateTime = DTP_VoucherDate.Value.Date
         LoadVoucher(0)
     End Sub
 
@@ -394,8 +411,7 @@ Public Class frmVoucher
     ''' </summary>
     Private Sub CalculateDebitCreditTotal(ByRef cDebitAmount As Decimal, ByRef cCreditAmount As Decimal)
         For r As Integer = iStartRow To grd.RowCount
-            cDebitAmount += grd.GetDecimal(r, eCol.DebitAmt)
-            cCreditAmount += grd.GetDecimal(r, eCol.CreditAmt)
+            If grd(r, eCol.DrCr).Text = "Dr" Then cDebitAmount += grd.GetDecimal(r, eCol.DebitAmt) Else cCreditAmount += grd.GetDecimal(r, eCol.CreditAmt)
         Next
     End Sub
 
@@ -442,6 +458,18 @@ Public Class frmVoucher
     End Sub
 
     Protected Overrides Sub Delete()
+        If Not IsInEditMode OrElse voucher Is Nothing Then Exit Sub
+        If MessageBox.Show(Me, Msg.DeleteConfirmation, Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then Exit Sub
+        Using numbering As New Global.BELMEVEL.NumberingVoucher()
+            numbering.ReNumberVoucherWhenVoucherDeleted(VouchersID)
+        End Using
+        Try
+            voucher.Delete()
+        Catch ex As ApplicationException
+            ShowErrorMsgBox(ex.Message)
+            Exit Sub
+        End Try
+        LoadVoucher(0)
     End Sub
 
     Private Function DisplayBillwiseForm(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal AA As AccountingAllocation) As Boolean
@@ -469,6 +497,7 @@ Public Class frmVoucher
     End Function
 
     Private Sub DisplayNewVoucherNumber()
+        If Not IsInEditMode Then txtVoucherNo.Text = GetNewVoucherNumber(DTP_VoucherDate.Value, VoucherTypeID)
     End Sub
 
     Private Sub DisplayServiceTaxBillwiseForm(ByVal AA As AccountingAllocation, ByVal rowindex As Integer, Optional ByVal IsJournal As Boolean = False, Optional ByVal IsFromTDS As Boolean = False)
@@ -513,6 +542,12 @@ Public Class frmVoucher
 
     Private Function DrCrStyleRow(ByVal rowIndex As Integer, ByVal IsDr As Boolean, Optional ByVal AA As AccountingAllocation = Nothing) As Integer
         grd(rowIndex, eCol.DrCr).Text = If(IsDr, "Dr", "Cr")
+        ' An amount already in the other side's column moves to this side's.
+        Dim other As eCol = If(IsDr, eCol.CreditAmt, eCol.DebitAmt)
+        If grd(rowIndex, other).Text <> String.Empty Then
+            grd.SetText(rowIndex, If(IsDr, eCol.DebitAmt, eCol.CreditAmt), grd(rowIndex, other).Text)
+            grd.SetText(rowIndex, other, String.Empty)
+        End If
         grd(rowIndex, eCol.DebitAmt).ReadOnly = Not IsDr
         grd(rowIndex, eCol.CreditAmt).ReadOnly = IsDr
         Return rowIndex
@@ -524,12 +559,13 @@ Public Class frmVoucher
 #Region "Public Methods"
 
     Public Sub EmptyFill() Implements ITransaction.EmptyFill
+        Document = New GeneralVoucher With {.Guid = System.Guid.NewGuid().ToString()}
         grd.RowCount = 0
         grd.RowCount = DefaultRows
         DrCrStyleRow(iStartRow, VDP.IsFirstEntryDr())
         DrCrStyleRow(iStartRow + 1, Not VDP.IsFirstEntryDr())
-        DTP_VoucherDate.Value = Date.Today
-        txtVoucherNo.Text = String.Empty
+        DTP_VoucherDate.Value = StartDateTime
+        DisplayNewVoucherNumber()
         txt_ReferenceNo.Text = String.Empty
         txt_Narration.Text = String.Empty
         ShowDebitCreditTotal()
@@ -553,9 +589,7 @@ Public Class frmVoucher
     End Sub
 
     Private Sub FillData(ByVal iVouchersID As Integer)
-
-
-
+        LoadVoucher(CObj(DRADEREL.Voucher.GetVoucher(iVouchersID)))
     End Sub
 
     Private Sub FillFormtoIssue()
@@ -590,6 +624,12 @@ Public Class frmVoucher
     Private Function GetAccountingAllocationObject(ByVal rowIndex As Integer) As AccountingAllocation
         Dim AA As New AccountingAllocation
         AA.LedgerID = CInt(GetProperty(rowIndex, "LedgerID"))
+        AA.LedgerName = grd(rowIndex, eCol.Particulars).Text
+        If GetProperty(rowIndex, "IA") IsNot Nothing Then
+            For Each IA As InventoryAllocation In CType(GetProperty(rowIndex, "IA"), InventoryAllocations).ToList()
+                AA.List_InventoryAllocations.Add(IA)
+            Next
+        End If
         AA.IsDeemedPositive = grd(rowIndex, eCol.DrCr).Text = "Dr"
         AA.Amount = grd.GetDecimal(rowIndex, If(AA.IsDeemedPositive, eCol.DebitAmt, eCol.CreditAmt))
         Return AA
@@ -619,8 +659,11 @@ Public Class frmVoucher
     Private Function GetGainLossAmount(ByVal LedgerID As Integer) As Decimal
 
     End Function
+    ''' <summary>The saved stock items of the ledger's line in the voucher.</summary>
     Private Function GetInventoryAllocationsForVoucher(ByVal iLedgerID As Integer, ByVal iVoucherID As Integer) As DRADEREL.InventoryAllocations
-
+        Dim saved As GeneralVoucher = TryCast(DRADEREL.Voucher.GetVoucher(iVoucherID), GeneralVoucher)
+        Dim AA As AccountingAllocation = If(saved Is Nothing, Nothing, saved.AccountingAllocations.FirstOrDefault(Function(a) a.LedgerID = iLedgerID))
+        Return If(AA Is Nothing, New DRADEREL.InventoryAllocations, CType(AA.List_InventoryAllocations, DRADEREL.InventoryAllocations))
     End Function
 
     Private Function GetLedgerIdAndAmount(ByVal rowIndex As Integer) As ArrayList
@@ -629,15 +672,24 @@ Public Class frmVoucher
 
     End Function
 
+    ''' <summary>The party's line: the first line with a ledger (the party comes first in every type's entry).</summary>
     Private Function GetPartyAllocationObject() As DRADEREL.AccountingAllocation
+        For r As Integer = iStartRow To grd.RowCount
+            If GetProperty(r, "LedgerID") IsNot Nothing Then Return GetAccountingAllocationObject(r)
+        Next
+        Return Nothing
     End Function
 
 
 
+    ''' <summary>The voucher's party ledger and its name.</summary>
     Private Sub GetPartyLedgerID()
+        GetPartyLedgerID(voucher.PartyLedgerID)
+        If PartyAllocation IsNot Nothing Then voucher.PartyName = PartyAllocation.LedgerName
     End Sub
     Private Sub GetPartyLedgerID(ByRef PartyLedgerID As Integer)
-
+        PartyAllocation = GetPartyAllocationObject()
+        If PartyAllocation IsNot Nothing Then PartyLedgerID = PartyAllocation.LedgerID
     End Sub
 
     Private Function GetProperty(ByVal rowIndex As Integer, ByVal key As Object) As Object
@@ -701,12 +753,19 @@ Public Class frmVoucher
     Private Sub SetProjectID()
     End Sub
 
+    ''' <summary>A new voucher object of the class of the type's kind (Payment, Contra, SalesVoucher, CreditNote, Memorandum...).</summary>
     Private Sub GetVoucherObject()
-        voucher = CType(Activator.CreateInstance(If(GetType(GeneralVoucher).Assembly.GetType("DRADEREL." & Text), GetType(GeneralVoucher))), GeneralVoucher)
+        Dim entity As Type = Nothing
+        For Each name As String In New String() {Kind.Replace(" ", ""), Kind.Replace(" ", "") & "Voucher"}
+            entity = GetType(GeneralVoucher).Assembly.GetType("DRADEREL." & name)
+            If entity IsNot Nothing AndAlso GetType(GeneralVoucher).IsAssignableFrom(entity) Then Exit For
+            entity = Nothing
+        Next
+        voucher = CType(Activator.CreateInstance(If(entity, GetType(GeneralVoucher))), GeneralVoucher)
     End Sub
 
-    Private Function GetVoucherTypeID(ByVal VouchersID As Integer) As Integer
-
+    Private Shared Function GetVoucherTypeID(ByVal VouchersID As Integer) As Integer
+        Return CInt(CheckNullDecimal(New Global.BELMEVEL.DBMisc().ExecuteQueryReturnField("SELECT VoucherTypesID FROM Vouchers WHERE VouchersID = @p0", VouchersID)))
     End Function
 
     Public Function GetWindowID() As String Implements BELMEVEL.IWindowID.GetWindowID
@@ -725,9 +784,15 @@ Public Class frmVoucher
         Return False
     End Function
 
+    ''' <summary>True for a sales ledger (Sales Accounts) in a sales voucher or credit note, or a purchase ledger (Purchase Accounts) in a purchase voucher or debit note: its line takes stock items.</summary>
     Private Function HasPurchaseSalesLedger(ByVal LedgerId As Integer, ByVal Abbr As String) As Boolean
-
-
+        Dim group As String
+        Select Case Abbr
+            Case "Sales", "Credit Note" : group = "Sales Accounts"
+            Case "Purchase", "Debit Note" : group = "Purchase Accounts"
+            Case Else : Return False
+        End Select
+        Return CInt(New Global.BELMEVEL.DBMisc().ExecuteQueryReturnField("SELECT COUNT(*) FROM LEDGER l INNER JOIN [Group] g ON g.GroupID = l.ParentID WHERE l.ID = @p0 AND (g.Name = @p1 OR g.ParentID IN (SELECT GroupID FROM [Group] WHERE Name = @p1))", LedgerId, group)) > 0
     End Function
 
     Private Function IfTotalsNotEqualThenAddNewRow(ByVal rowIndex As Integer, ByVal bFromNarrationRow As Boolean) As Boolean
@@ -844,19 +909,63 @@ Public Class frmVoucher
     Private Function IsVATSelected() As Boolean
     End Function
 
+    ''' <summary>
+    ''' The stock items of a sales or purchase ledger's line, entered in the inventory allocation
+    ''' dialog; the line keeps them and its amount becomes their total. False when the line has no
+    ''' items to take or the dialog was left.
+    ''' </summary>
     Private Function LoadInventoryAllocationForm(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal AA As AccountingAllocation) As Boolean
+        If Not HasPurchaseSalesLedger(AA.LedgerID, Kind) Then Return False
+        If AA.List_InventoryAllocations.Count = 0 AndAlso IsInEditMode Then
+            For Each IA As InventoryAllocation In GetInventoryAllocationsForVoucher(AA.LedgerID, VouchersID)
+                AA.List_InventoryAllocations.Add(IA)
+            Next
+        End If
+        Using items As IInventoryAllocation = ChildWindowFactory.GetInventoryAllocationWindow()
+            items.Parameters = New ParamInventoryAllocation With {.AA = AA, .Voucher = Document}
+            If items.ShowDialog() <> DialogResult.OK Then Return False
+        End Using
+        ExtraData(rowIndex)("IA") = AA.List_InventoryAllocations
+        grd.SetText(rowIndex, If(AA.IsDeemedPositive, eCol.DebitAmt, eCol.CreditAmt), AA.List_InventoryAllocations.Cast(Of InventoryAllocation)().Sum(Function(i) i.Amount).ToString("0.##"))
+        ShowDebitCreditTotal(rowIndex)
+        IfTotalsNotEqualThenAddNewRow(rowIndex, False)
+        Return True
     End Function
 
     Protected Overrides Sub LoadVoucher(ByVal VouchNo As Integer)
         MyBase.LoadVoucher(VouchNo)
-        If VouchNo = 0 Then EmptyFill()
+        If VouchNo = 0 Then EmptyFill() Else FillData(VouchNo)
     End Sub
     ''' <summary>
     ''' A boxed Integer held in an Object variable binds here at compile time, not to the Integer
     ''' overload above.
     ''' </summary>
     Protected Overrides Sub LoadVoucher(ByVal obj As Object)
-
+        Dim v As GeneralVoucher = TryCast(obj, GeneralVoucher)
+        If v Is Nothing Then Exit Sub
+        voucher = v
+        Document = v
+        grd.RowCount = 0
+        For Each AA As AccountingAllocation In v.AccountingAllocations
+            grd.RowCount += 1
+            DrCrStyleRow(grd.RowCount, AA.IsDeemedPositive)
+            grd(grd.RowCount, eCol.Particulars).Text = CheckNullString(New Global.BELMEVEL.DBMisc().ExecuteQueryReturnField("SELECT Name FROM LEDGER WHERE ID = @p0", AA.LedgerID))
+            ExtraData(grd.RowCount) = New Hashtable From {{"LedgerID", AA.LedgerID}}
+            If AA.List_InventoryAllocations.Count > 0 Then ExtraData(grd.RowCount)("IA") = AA.List_InventoryAllocations
+            grd.SetText(grd.RowCount, If(AA.IsDeemedPositive, eCol.DebitAmt, eCol.CreditAmt), AA.Amount.ToString("0.##"))
+        Next
+        DTP_VoucherDate.Value = v.VoucherDate
+        txtVoucherNo.Text = v.VoucherNumber
+        txt_ReferenceNo.Text = v.Reference
+        txt_Narration.Text = v.Narration
+        If String.IsNullOrEmpty(v.Guid) OrElse IsDummyAddMode Then v.Guid = System.Guid.NewGuid().ToString()
+        If IsDummyAddMode Then
+            IsDummyAddMode = False
+            MyBase.LoadVoucher(0)
+            DTP_VoucherDate.Value = StartDateTime
+            DisplayNewVoucherNumber()
+        End If
+        ShowDebitCreditTotal()
     End Sub
 
     Protected Overrides Sub Memorize()
@@ -864,10 +973,16 @@ Public Class frmVoucher
     End Sub
 
 
+    ''' <summary>The kind of the voucher type (its primary voucher type: Payment, Sales, Credit Note...).</summary>
+    Private Kind As String
+
     Private Sub OnVoucherTypeChange()
-        ' The gallery names the type (VoucherType.Name); its abbreviation is 004's constant of that name.
-        Dim abbr As System.Reflection.FieldInfo = GetType(Global.BELMEVEL.VoucherType.Abbr).GetField(Text.Replace(" ", "_"))
-        VDP = New VoucherFactory(If(abbr Is Nothing, Text, CStr(abbr.GetValue(Nothing)))).CreateDataProvider()
+        Dim type As DataTable = New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT t.Name, p.Primary_VoucherType FROM VoucherType t LEFT JOIN tblPrimaryVoucherType p ON p.PkPrimaryID = t.TypeOfVoucher WHERE t.VoucherType_Id = @p0", VoucherTypeID)
+        If type.Rows.Count > 0 AndAlso Text = String.Empty Then Text = CheckNullString(type.Rows(0)("Name"))
+        Kind = If(type.Rows.Count > 0 AndAlso Not IsDBNull(type.Rows(0)(1)), CStr(type.Rows(0)(1)), Text)
+        ' The kind's abbreviation is 004's constant of that name.
+        Dim abbr As System.Reflection.FieldInfo = GetType(Global.BELMEVEL.VoucherType.Abbr).GetField(Kind.Replace(" ", "_"))
+        VDP = New VoucherFactory(If(abbr Is Nothing, Kind, CStr(abbr.GetValue(Nothing)))).CreateDataProvider()
         lbl_VoucherTypeName.Text = Text
     End Sub
     Private Sub VisibleNameOnReceipt()
@@ -934,12 +1049,18 @@ Public Class frmVoucher
         For r As Integer = iStartRow To grd.RowCount
             If GetProperty(r, "LedgerID") IsNot Nothing Then voucher.LIST_ACCOUNTINGALLOCATIONS.Add(GetAccountingAllocationObject(r))
         Next
+        GetPartyLedgerID()
         Try
             voucher.Save()
         Catch ex As ApplicationException
-            ShowErrorMsgBox(ex.Message)
+            ShowErrorMsgBox(ErrorText(ex.Message))
             Exit Sub
         End Try
+        If Not IsInEditMode Then
+            Using numbering As New Global.BELMEVEL.NumberingVoucher()
+                numbering.ReNumberVoucherWhenVoucherInsert(voucher.PrimaryKeyID)
+            End Using
+        End If
         OnMasterSave(New BELMEVEL.MasterSaveEventArgs With {.VouchersID = voucher.PrimaryKeyID, .Success = True})
     End Sub
 
@@ -961,8 +1082,18 @@ Public Class frmVoucher
     ''' </summary>
     Private Sub SetCurBalanceOfLedgerCombo(ByVal ID As Integer)
     End Sub
+    ''' <summary>The text of an error the voucher reports by its ErrorCases name (other texts as they are).</summary>
+    Private Shared Function ErrorText(ByVal message As String) As String
+        If Not [Enum].IsDefined(GetType(Global.BELMEVEL.ErrorCases), message) Then Return message
+        Return New Global.BELMEVEL.BELMEVELException(CType([Enum].Parse(GetType(Global.BELMEVEL.ErrorCases), message), Global.BELMEVEL.ErrorCases)).Message
+    End Function
+
     Private Sub SetDefaultValuesInDRADERELObject()
+        voucher.PrimaryKeyID = VouchersID
+        voucher.Guid = Document.Guid
         voucher.VoucherTypeID = VoucherTypeID
+        ' A new voucher takes the number of its place by date unless one was typed.
+        If Not IsInEditMode AndAlso (txtVoucherNo.Text = String.Empty OrElse txtVoucherNo.Text = GetNewVoucherNumber(StartDateTime, VoucherTypeID)) Then DisplayNewVoucherNumber()
         voucher.VoucherNumber = txtVoucherNo.Text
         voucher.VoucherDate = DTP_VoucherDate.Value
         voucher.Reference = txt_ReferenceNo.Text
@@ -1033,6 +1164,7 @@ Public Class frmVoucher
                     Return False
                 End If
                 ExtraData(rowIndex) = If(found.Length = 0, Nothing, New Hashtable From {{"LedgerID", CInt(found(0)("ID"))}})
+                If found.Length > 0 Then LoadInventoryAllocationForm(rowIndex, colIndex, GetAccountingAllocationObject(rowIndex))
             Case eCol.DebitAmt, eCol.CreditAmt
                 If sValue <> String.Empty AndAlso Not IsNumeric(sValue) Then Return False
                 grd.SetText(rowIndex, colIndex, sValue)
@@ -1065,7 +1197,7 @@ Public Class frmVoucher
     Private Sub frmVoucher_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         OnVoucherTypeChange()
         InitializeGrid()
-        LoadVoucher(0)
+        If OldVoucher IsNot Nothing Then LoadVoucher(CObj(OldVoucher)) Else LoadVoucher(VouchersID)
     End Sub
 
     Private Sub frmVoucher_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)

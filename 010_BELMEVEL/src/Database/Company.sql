@@ -1471,6 +1471,9 @@ INSERT INTO tblRightsMenus (fldID, fldText, fldFeature, fldEvent, fldParentMenu)
 ('{65B9CC8B-DF5C-4006-8635-C0788AC03C2F}', 'Weekly Off', 'WeeklyOff', 'frmPayrollMasters', 'mnuPayrollMasters'),
 ('{ec557fff-ef57-4461-a20f-1fde26e61b8a}', 'Holiday Calendar', 'HolidayMaster', 'frmPayrollMasters', 'mnuPayrollMasters'),
 ('{9036BEF8-C366-4fa9-8BCF-25B64394DCBB}', 'Pay Slip', '', 'frmPaySlip', 'mnuPayrollSetup')
+-- w14 (012 voucher entry): a voucher's attached files, kept under the voucher's Guid (012 frmAttachments,
+-- frmDisplayAttachments): file name, extension, the file's path and a description.
+CREATE TABLE ATTACHMENTS (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, GUID nvarchar(50) NULL, FILENAME nvarchar(255) NULL, EXTENSION nvarchar(20) NULL, SERVERFILENAME nvarchar(1000) NULL, DESCRIPTION nvarchar(255) NULL)
 -- w11 (a new company's own data, issue 11 item 2): the primary account groups and their usual sub-groups, and
 -- the primary voucher types with their kinds.
 -- Account groups ([Group]): GroupID is the group's position index as the code numbers it (013 General1
