@@ -15,7 +15,7 @@ Public Class BaseDlgReportCustomize
     Protected selectControl As Object
     Protected strWindowID As String
     Protected bShowAppearanceOfName As Boolean
-    Protected prop As Object
+    Protected Friend prop As Object
 
 #Region "Layout"
     ''' <summary>The dialog's tabs (title, font, chart) and the grid tab the dialogs add their own pages to.</summary>
@@ -24,6 +24,10 @@ Public Class BaseDlgReportCustomize
     Protected Friend WithEvents TabPageFont As New Syncfusion.Windows.Forms.Tools.TabPageAdv("Font")
     Protected Friend WithEvents TabPageChart As New Syncfusion.Windows.Forms.Tools.TabPageAdv("Chart")
     Protected Friend WithEvents GridTab As New Syncfusion.Windows.Forms.Tools.TabPageAdv("Options")
+    ''' <summary>The date tab: the period the report covers (the options' StartDate to EndDate).</summary>
+    Protected Friend WithEvents TabPageDate As New Syncfusion.Windows.Forms.Tools.TabPageAdv("Period")
+    Protected Friend WithEvents dtpFrom As New DateTimePicker With {.Name = "dtpFrom", .Format = DateTimePickerFormat.Short, .Location = New Point(80, 8)}
+    Protected Friend WithEvents dtpTo As New DateTimePicker With {.Name = "dtpTo", .Format = DateTimePickerFormat.Short, .Location = New Point(80, 36)}
     Protected Friend WithEvents txtTitle As New TextBox
     Protected Friend WithEvents BtnFont As New Button
     ''' <summary>The middle area and the options area the dialogs lay their controls on.</summary>
@@ -77,7 +81,12 @@ Public Class BaseDlgReportCustomize
         BtnFont.Text = "Font..."
         BtnFont.Location = New Point(8, 8)
         TabPageFont.Controls.Add(BtnFont)
+        TabPageDate.Controls.Add(New Label With {.Text = "From", .Location = New Point(8, 11), .AutoSize = True})
+        TabPageDate.Controls.Add(New Label With {.Text = "To", .Location = New Point(8, 39), .AutoSize = True})
+        TabPageDate.Controls.Add(dtpFrom)
+        TabPageDate.Controls.Add(dtpTo)
         BaseTabControl.Dock = DockStyle.Fill
+        If bDateTab Then BaseTabControl.TabPages.Add(TabPageDate)
         BaseTabControl.TabPages.Add(GridTab)
         BaseTabControl.TabPages.Add(TabPageTitle)
         If bFontTab Then BaseTabControl.TabPages.Add(TabPageFont)
@@ -88,13 +97,19 @@ Public Class BaseDlgReportCustomize
         Controls.Add(PnlButtons)
     End Sub
 
+    ''' <summary>The dialog's own controls (its designer puts them on the form) go on the Options tab, which is made big enough to show them.</summary>
     Private Sub BaseDlgReportCustomize_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        For Each c As Control In Controls.Cast(Of Control)().Where(Function(x) x IsNot BaseTabControl AndAlso x IsNot lblHeader AndAlso x IsNot PnlButtons).ToArray()
+            c.Location = New Point(Math.Max(0, c.Left), Math.Max(0, c.Top))
+            GridTab.Controls.Add(c)
+            ClientSize = New Size(Math.Max(ClientSize.Width, c.Right + 16), Math.Max(ClientSize.Height, c.Bottom + PnlButtons.Height + lblHeader.Height + 40))
+        Next
+        ClientSize = New Size(Math.Max(ClientSize.Width, 360), Math.Max(ClientSize.Height, 200))
         If prop IsNot Nothing Then SetControls(prop)
     End Sub
 
-    ''' <summary>OK writes the choices into the options before the dialog closes.</summary>
+    ''' <summary>OK writes the base tabs' choices (title, period) into the options before the dialog closes; the report then takes the dialog's own (UpdateReportParameters).</summary>
     Private Sub btnOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnOK.Click
-        UpdateReportParameters()
         If prop IsNot Nothing Then GetControlValues(prop)
     End Sub
 
@@ -111,13 +126,21 @@ Public Class BaseDlgReportCustomize
 
     Protected Sub SetControlValues(ByVal options As Object)
         Dim o As ReportOptionsBase = TryCast(options, ReportOptionsBase)
-        If o IsNot Nothing Then txtTitle.Text = o.Title
+        If o Is Nothing Then Return
+        txtTitle.Text = o.Title
+        If o.StartDate > dtpFrom.MinDate Then dtpFrom.Value = o.StartDate
+        If o.EndDate > dtpTo.MinDate Then dtpTo.Value = o.EndDate
     End Sub
 
     ''' <summary>Reads the base tabs' controls back into the options.</summary>
     Protected Sub GetControlValues(ByVal options As Object)
         Dim o As ReportOptionsBase = TryCast(options, ReportOptionsBase)
-        If o IsNot Nothing Then o.Title = txtTitle.Text
+        If o Is Nothing Then Return
+        o.Title = txtTitle.Text
+        If bDateTab Then
+            o.StartDate = dtpFrom.Value.Date
+            o.EndDate = dtpTo.Value.Date
+        End If
     End Sub
 
     ''' <summary>The control inside container named after the saved setting cpt (Nothing when there is none).</summary>

@@ -286,11 +286,13 @@ Public Class BaseReports
     End Sub
 
     ''' <summary>
-    ''' Opens the report's options dialog (found by name: DlgCR + the report's name without "frm")
-    ''' on the given tab with the report's options, and rebuilds the report when it closes with OK.
+    ''' Opens the report's options dialog (found by name: DlgCR + the report's name without "frm",
+    ''' else the dialog made for the options' type) on the given tab with the report's options, and
+    ''' rebuilds the report over the options it gives back when it closes with OK.
     ''' </summary>
     Protected Sub ShowCustomize_Base(ByVal eTab As eTabIndex, ByVal iUserTabIndex As Integer, ByVal displayOptions As Object, Optional ByRef selectControl As Object = Nothing)
         Dim dlgType As Type = Me.GetType().Assembly.GetType(Me.GetType().Namespace & ".DlgCR" & Me.GetType().Name.Substring(3), False, True)
+        If dlgType Is Nothing AndAlso displayOptions IsNot Nothing Then dlgType = Me.GetType().Assembly.GetTypes().FirstOrDefault(Function(t) GetType(BaseDlgReportCustomize).IsAssignableFrom(t) AndAlso t.GetConstructors().Any(Function(c) c.GetParameters().Length > 0 AndAlso c.GetParameters()(0).ParameterType Is displayOptions.GetType()))
         If dlgType Is Nothing Then Return
         Dim dlgObject As Object = Nothing
         For Each ctor As Reflection.ConstructorInfo In dlgType.GetConstructors()
@@ -307,10 +309,19 @@ Public Class BaseReports
         Next
         If dlgObject Is Nothing Then dlgObject = Activator.CreateInstance(dlgType)
         Using dlg As Form = CType(dlgObject, Form)
+            Dim baseDlg As BaseDlgReportCustomize = TryCast(dlg, BaseDlgReportCustomize)
+            If baseDlg IsNot Nothing Then
+                baseDlg.m_rptAssociatedReport = Me
+                baseDlg.prop = displayOptions
+            End If
             Dim customize As IReportCustomizeDialog = TryCast(dlg, IReportCustomizeDialog)
             If customize IsNot Nothing Then customize.UpdateControls(displayOptions)
             If dlg.ShowDialog(Me) = DialogResult.OK Then
-                If customize IsNot Nothing Then customize.UpdateReportParameters()
+                If customize IsNot Nothing Then
+                    customize.UpdateReportParameters()
+                    Dim changed As Object = customize.GetObjectToSerialize()
+                    If changed IsNot Nothing Then SetParam(changed)
+                End If
                 UpdateReport()
             End If
         End Using
@@ -532,6 +543,7 @@ Public Class BaseReports
     End Function
 
     Public Overridable Sub ShowCustomize(ByVal eTab As eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements IReportForm.ShowCustomize
+        ShowCustomize_Base(eTab, iUserTabIndex, Options, selectControl)
     End Sub
 
     Public Overridable Sub ResizeToFit() Implements IReportForm.ResizeToFit

@@ -2,7 +2,8 @@ Imports BELMEVEL.Reports.Collection.DayBook
 
 ''' <summary>
 ''' The day book's data: the company's vouchers (not cancelled) dated in the options' period
-''' (FromDate to ToDate), oldest first, one VoucherRow each over its accounting lines
+''' (FromDate to ToDate) with a line for the options' ledger (LedgerCriteriaID, when one is
+''' chosen), oldest first, one VoucherRow each over its accounting lines
 ''' (Vouchers, AccountingAllocations): the party (or first line's ledger), debit and credit totals.
 ''' </summary>
 Public Class DayBookData
@@ -24,8 +25,9 @@ Public Class DayBookData
             "(SELECT SUM(a.Amount) FROM AccountingAllocations a WHERE a.VouchersID = v.VouchersID AND a.DeemedPositive = 1) AS Debit, " &
             "(SELECT SUM(a.Amount) FROM AccountingAllocations a WHERE a.VouchersID = v.VouchersID AND a.DeemedPositive = 0) AS Credit " &
             "FROM Vouchers v LEFT JOIN VoucherTypes t ON t.VoucherTypesID = v.VoucherTypesID " &
-            "WHERE v.IsCancelled = 0 AND v.VoucherDate >= @p0 AND v.VoucherDate <= @p1 ORDER BY v.VoucherDate, v.VouchersID",
-            CDate(o.FromDate), CDate(o.ToDate))
+            "WHERE v.IsCancelled = 0 AND v.VoucherDate >= @p0 AND v.VoucherDate <= @p1 " &
+            "AND (@p2 <= 0 OR EXISTS (SELECT 1 FROM AccountingAllocations a WHERE a.VouchersID = v.VouchersID AND a.LedgerID = @p2)) ORDER BY v.VoucherDate, v.VouchersID",
+            CDate(o.FromDate), CDate(o.ToDate), o.LedgerCriteriaID)
         For Each r As DataRow In dt.Rows
             Dim vr As New VoucherRow
             vr.VoucherID = CInt(r("VouchersID"))

@@ -23,6 +23,7 @@ Imports BELMEVEL.UI.Controls
 
 #Region "Constructors/Destructor"
     Public Sub New(ByVal prop As ParamDayBook, ByVal strWindowID As String, Optional ByVal bFontTab As Boolean = True, Optional ByVal bChartTab As Boolean = True, Optional ByVal bDateTab As Boolean = True, Optional ByVal eTab As eTabIndex = eTabIndex.FONT, Optional ByVal iUserTabIndex As Integer = 0, Optional ByVal selectControl As Object = Nothing)
+        MyBase.New(prop, strWindowID, bFontTab, bChartTab, bDateTab, eTab, iUserTabIndex, selectControl)
         InitializeComponent()
     End Sub
 #End Region
@@ -126,6 +127,7 @@ Imports BELMEVEL.UI.Controls
 
         ' m_rptAssociatedReport must hold a DayBook, or the cast throws.
         rpt = CType(m_rptAssociatedReport, frmDayBook)
+        If CboLedgerName.SelectedValue IsNot Nothing Then DisplayOptions.LedgerCriteriaID = CInt(CboLedgerName.SelectedValue)
         objDisplayOptions = CType(GetObjectToSerialize(), ParamDayBook)
         rpt.DisplayOptions = objDisplayOptions
 
@@ -166,6 +168,8 @@ Imports BELMEVEL.UI.Controls
         dr(0) = CONST_All
         dr(1) = "<All Ledger>"
         dtLedger.Rows.InsertAt(dr, 0)
+        CboLedgerName.BindDataWithSelect(dtLedger.DefaultView, dtLedger.Columns(0).ColumnName, dtLedger.Columns(1).ColumnName, True)
+        If DisplayOptions IsNot Nothing AndAlso DisplayOptions.LedgerCriteriaID > 0 Then CboLedgerName.SelectedValue = DisplayOptions.LedgerCriteriaID
 
     End Sub
 

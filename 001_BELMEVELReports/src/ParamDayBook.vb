@@ -557,9 +557,25 @@ Public Class ParamDayBook
     Public Property CustomPeriodID As Object
     Public Property DayBookAccKey As Object
     Public Property DefCurrency As Object
+    ''' <summary>The first day of the day book's period: the options' StartDate.</summary>
     Public Property FromDate As Object
+        Get
+            Return StartDate
+        End Get
+        Set(ByVal value As Object)
+            StartDate = CDate(value)
+        End Set
+    End Property
     Public Property Reconcilie As Boolean
+    ''' <summary>The last day of the day book's period: the options' EndDate.</summary>
     Public Property ToDate As Object
+        Get
+            Return EndDate
+        End Get
+        Set(ByVal value As Object)
+            EndDate = CDate(value)
+        End Set
+    End Property
     Public Property sWindowID As Object
     Public Property strCostCenterID As Object
     Public Property strHorFromDate As Object

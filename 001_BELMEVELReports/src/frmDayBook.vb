@@ -176,6 +176,7 @@ Public Class frmDayBook
     ''' selectControl is ByRef, so the caller's variable can be replaced during the call.
     ''' </summary>
     Private Overloads Sub ShowCustomize(ByVal eTab As BELMEVEL.eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements BELMEVEL.ICustomizable.ShowCustomize
+        MyBase.ShowCustomize_Base(eTab, iUserTabIndex, DisplayOptions, selectControl)
     End Sub
 
     ''' <summary>

@@ -1301,3 +1301,12 @@ CREATE VIEW tmpCancelledvch AS SELECT * FROM Vouchers WHERE IsCancelled = 1
 GO
 CREATE VIEW tmpVchType AS SELECT VoucherTypesID AS Type_ID, Name FROM VoucherTypes
 GO
+
+-- w16 (001 reports R1-R23): the lists the report options dialogs fill (ledgers of a group, or all
+-- with -1; groups).
+CREATE PROCEDURE usp_RCP_DayBook_Get @iGroupID int AS
+SELECT ID, Name FROM LEDGER WHERE @iGroupID = -1 OR ParentID = @iGroupID ORDER BY Name
+GO
+CREATE PROCEDURE usp_RCP_GroupList_Get @ExcludeLedger bit, @bShowNotAvailableGroup bit AS
+SELECT GroupID, Name FROM [Group] ORDER BY Name
+GO

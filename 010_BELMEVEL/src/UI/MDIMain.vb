@@ -264,6 +264,7 @@ Partial Public Class MDIMain
         VouchersGallery
         Help
         Search
+        Customize
     End Enum
 
     Private Sub MDIMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
@@ -377,6 +378,10 @@ Partial Public Class MDIMain
         'Alt T
         kb = New HotKey(Keys.T, True, False, False, True)
         kb.Tag = Accelerators.VouchersGallery
+        Me.RegisterHotKey(kb)
+        'F12: the active report's options dialog
+        kb = New HotKey(Keys.F12, False, False, False, True)
+        kb.Tag = Accelerators.Customize
         Me.RegisterHotKey(kb)
     End Sub
 
@@ -655,6 +660,8 @@ eh:
         Select Case accl
             Case Accelerators.Home
                 ShowHomePage(sender, New System.EventArgs)
+            Case Accelerators.Customize
+                If TypeOf ActiveMdiChild Is ICustomizable Then CType(ActiveMdiChild, ICustomizable).ShowCustomize(eTabIndex.DISPLAY)
             Case Else
                 ProcessNavigateCommand(accl)
         End Select

@@ -13,12 +13,13 @@ Namespace UI
 
         Private WithEvents lvReports As New ListView With {.Dock = DockStyle.Fill, .View = View.List, .MultiSelect = False, .Sorting = SortOrder.Ascending}
 
-        ''' <summary>Lists every report window of the reports part (ReportsFactory opens report X as its window frmX).</summary>
+        ''' <summary>Lists every report window of the reports part (ReportsFactory opens report X as its window frmX), not a base window others build on.</summary>
         Public Sub New()
             Text = "Reports"
             Controls.Add(lvReports)
-            For Each t As Type In GetType(BELMEVEL.Reports.ReportsFactory).Assembly.GetTypes()
-                If t.Name.StartsWith("frm") AndAlso Not t.IsAbstract AndAlso GetType(IReportForm).IsAssignableFrom(t) Then lvReports.Items.Add(t.Name.Substring(3))
+            Dim types As Type() = GetType(BELMEVEL.Reports.ReportsFactory).Assembly.GetTypes()
+            For Each t As Type In types
+                If t.Name.StartsWith("frm") AndAlso Not t.IsAbstract AndAlso GetType(IReportForm).IsAssignableFrom(t) AndAlso Not types.Any(Function(x) x.BaseType Is t) Then lvReports.Items.Add(t.Name.Substring(3))
             Next
         End Sub
 

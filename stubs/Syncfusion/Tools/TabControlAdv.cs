@@ -5,8 +5,10 @@ using System.Windows.Forms;
 
 namespace Syncfusion.Windows.Forms.Tools
 {
-    public class TabControlAdv : TabControl
+    public class TabControlAdv : TabControl, System.ComponentModel.ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         private readonly TabHeaderControl headerControl = new TabHeaderControl();
         private readonly TabPairCollection tabPairs = new TabPairCollection();
 

@@ -238,8 +238,8 @@ Public Class AutoCompleteCombo
     ''' <summary>Fills the list from values (objects with the valueMember and displayMember properties); bSelect selects the first.</summary>
     Public Sub BindDataWithSelect(ByVal values As IList, ByVal valueMember As String, ByVal displayMember As String, ByVal bSelect As Boolean)
         DataSource = Nothing
-        DisplayMember = displayMember
-        ValueMember = valueMember
+        Me.DisplayMember = displayMember
+        Me.ValueMember = valueMember
         DataSource = values
         If bSelect AndAlso Items.Count > 0 Then SelectedIndex = 0
     End Sub

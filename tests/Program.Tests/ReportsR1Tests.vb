@@ -1,0 +1,140 @@
+Imports System.Reflection
+Imports BELMEVEL
+Imports BELMEVEL.Reports
+Imports DRADEREL
+
+''' <summary>
+''' Reports R1-R23 opened as the gallery (Alt+R) opens them, over a company of their own (ReportCo):
+''' groups, ledgers, and vouchers saved through 007's voucher classes. Totals below are worked by hand.
+''' </summary>
+<Collection("Company")>
+Public Class ReportsR1Tests
+    Private Shared ReadOnly Setup As New Lazy(Of Boolean)(AddressOf CreateCompany)
+    Private Shared db As CompanyDatabaseFixture
+    Private Shared ReadOnly Ledger As New Dictionary(Of String, Integer)
+
+    Public Sub New(ByVal fixture As CompanyDatabaseFixture)
+        db = fixture
+        Assert.True(Setup.Value)
+    End Sub
+
+    ''' <summary>
+    ''' ReportCo: Capital 50000 brought in as cash on 20-Dec-2025; in Nov/Dec 2026 rent 3000 and
+    ''' furniture 7000 paid from the bank, Ravi pays 12000 into the bank, sales of 20000 to Ravi,
+    ''' 25000 cash to the bank, 4000 cash to Mehta.
+    ''' </summary>
+    Private Shared Function CreateCompany() As Boolean
+        db.CreateCompanyDatabase("ReportCo")
+        db.Execute("ReportCo",
+            "INSERT INTO [Group] (Name, ParentID) VALUES ('Capital Account', 0), ('Current Assets', 0), ('Fixed Assets', 0), ('Sales Accounts', 0), ('Indirect Expenses', 0), ('Current Liabilities', 0)",
+            "INSERT INTO [Group] (Name, ParentID) SELECT 'Cash-in-hand', GroupID FROM [Group] WHERE Name = 'Current Assets'",
+            "INSERT INTO [Group] (Name, ParentID) SELECT 'Bank Accounts', GroupID FROM [Group] WHERE Name = 'Current Assets'",
+            "INSERT INTO [Group] (Name, ParentID) SELECT 'Sundry Debtors', GroupID FROM [Group] WHERE Name = 'Current Assets'",
+            "INSERT INTO [Group] (Name, ParentID) SELECT 'Sundry Creditors', GroupID FROM [Group] WHERE Name = 'Current Liabilities'")
+        For Each l As String() In {({"Cash", "Cash-in-hand"}), ({"State Bank", "Bank Accounts"}), ({"Rent", "Indirect Expenses"}), ({"Sales", "Sales Accounts"}),
+                                   ({"Ravi Traders", "Sundry Debtors"}), ({"Capital", "Capital Account"}), ({"Furniture", "Fixed Assets"}), ({"Mehta Supplies", "Sundry Creditors"})}
+            db.ExecuteWith("ReportCo", "INSERT INTO LEDGER (Name, ParentID) SELECT @name, GroupID FROM [Group] WHERE Name = @group", l(0), l(1))
+        Next
+        db.ExecuteWith("ReportCo", "UPDATE LEDGER SET DepreciationRate = @rate WHERE Name = 'Furniture'", 10)
+        For Each r As DataRow In db.Query("ReportCo", "SELECT ID, Name FROM LEDGER").Rows
+            Ledger(r("Name").ToString()) = CInt(r("ID"))
+        Next
+        Dim companies As New BELMEVEL.CompanyCollection
+        companies.OpenCompany("ReportCo", True)
+        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
+        Try
+            Save(New Journal, "J-1", New Date(2025, 12, 20), "Cash", 50000D, "Capital", -50000D)
+            Save(New Payment, "P-1", New Date(2026, 12, 15), "Rent", 3000D, "Furniture", 7000D, "State Bank", -10000D)
+            Save(New Receipt, "R-1", New Date(2026, 12, 15), "State Bank", 12000D, "Ravi Traders", -12000D)
+            Save(New Journal, "J-2", New Date(2026, 12, 15), "Ravi Traders", 20000D, "Sales", -20000D)
+            Save(New Journal, "C-1", New Date(2026, 12, 10), "State Bank", 25000D, "Cash", -25000D)
+            Save(New Payment, "P-2", New Date(2026, 11, 5), "Mehta Supplies", 4000D, "Cash", -4000D)
+        Finally
+            Singleton.BELMEVELInstance = Nothing
+            companies.Dispose()
+            gCompany.Database = "HomeCo"
+        End Try
+        Return True
+    End Function
+
+    ''' <summary>Saves voucher v with its lines: ledger name, amount (positive: debit, negative: credit).</summary>
+    Private Shared Sub Save(ByVal v As GeneralVoucher, ByVal number As String, ByVal dated As Date, ByVal ParamArray lines() As Object)
+        v.VoucherNumber = number
+        v.VoucherDate = dated
+        For i As Integer = 0 To lines.Length - 1 Step 2
+            Dim amount As Decimal = CDec(lines(i + 1))
+            v.LIST_ACCOUNTINGALLOCATIONS.Add(New AccountingAllocation With {.LedgerID = Ledger(CStr(lines(i))), .Amount = Math.Abs(amount), .IsDeemedPositive = amount > 0})
+        Next
+        v.Save()
+    End Sub
+
+    ''' <summary>Opens ReportCo with the main window and runs check on it; HomeCo is the company again after.</summary>
+    Private Shared Sub WithMain(ByVal check As Action(Of BELMEVEL.UI.MDIMain))
+        Dim companies As New BELMEVEL.CompanyCollection
+        companies.OpenCompany("ReportCo", True)
+        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
+        Dim main As BELMEVEL.UI.MDIMain = BELMEVEL.UI.MDIMain.DefInstance
+        Try
+            main.Show()
+            check(main)
+        Finally
+            main.Hide()
+            main.Dispose()
+            Singleton.BELMEVELInstance = Nothing
+            companies.Dispose()
+            gCompany.Database = "HomeCo"
+        End Try
+    End Sub
+
+    ''' <summary>Opens report name as the reports gallery does (its saved options).</summary>
+    Private Shared Function Open(ByVal name As String) As Form
+        Return CType(New ReportsFactory().ShowReport(name, Nothing), Form)
+    End Function
+
+    ''' <summary>Presses F12 on the main window and answers the options dialog that opens with answer.</summary>
+    Private Shared Sub Customize(ByVal main As Form, ByVal answer As Action(Of BaseDlgReportCustomize))
+        Dim seen As Boolean
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim dlg As BaseDlgReportCustomize = Application.OpenForms.OfType(Of BaseDlgReportCustomize)().FirstOrDefault(Function(x) x.Modal)
+                               If dlg Is Nothing Then Return
+                               t.Stop()
+                               seen = True
+                               answer(dlg)
+                               CType(Field(dlg, "btnOK"), Button).PerformClick()
+                           End Sub
+        t.Start()
+        Press(main, Keys.F12)
+        t.Dispose()
+        Assert.True(seen, "no options dialog")
+    End Sub
+
+    ''' <summary>Sets the options dialog's period (its date tab).</summary>
+    Private Shared Sub Period(ByVal dlg As BaseDlgReportCustomize, ByVal from As Date, ByVal upTo As Date)
+        CType(Field(dlg, "dtpFrom"), DateTimePicker).Value = from
+        CType(Field(dlg, "dtpTo"), DateTimePicker).Value = upTo
+    End Sub
+
+    ''' <summary>The report's grid of that name.</summary>
+    Private Shared Function Grid(ByVal report As Form, ByVal name As String) As GridExtensions.MyGridControl
+        Return CType(Field(report, name), GridExtensions.MyGridControl)
+    End Function
+
+    ''' <summary>The text of each row of grid's columns, joined by blanks.</summary>
+    Private Shared Function Rows(ByVal grid As GridExtensions.MyGridControl, ByVal ParamArray cols() As Integer) As String()
+        Return Enumerable.Range(1, grid.RowCount).Select(Function(r) String.Join(" ", cols.Select(Function(c) grid(r, c).Text))).Where(Function(s) s.Trim() <> "").ToArray()
+    End Function
+
+    <Fact>
+    Public Sub R1DayBookF12ChangesItsPeriod()
+        WithMain(Sub(main)
+                     Dim report As frmDayBook = CType(Open("DayBook"), frmDayBook)
+                     report.SetParam(New ParamDayBook With {.FromDate = New Date(2026, 12, 15), .ToDate = New Date(2026, 12, 15)})
+                     report.UpdateReport()
+                     Assert.Equal(42000D, Grid(report, "grdGT").Float(0, 10))
+                     Customize(main, Sub(dlg) Period(dlg, New Date(2026, 12, 1), New Date(2026, 12, 31)))
+                     Assert.Equal(New String() {"C-1 25000", "P-1 10000", "R-1 12000", "J-2 20000"}, Rows(Grid(report, "grd"), 9, 10))
+                     Assert.Equal(67000D, Grid(report, "grdGT").Float(0, 11))
+                 End Sub)
+    End Sub
+End Class
