@@ -287,15 +287,19 @@ Public Class BaseReports
 
     ''' <summary>
     ''' Opens the report's options dialog (found by name: DlgCR + the report's name without "frm",
-    ''' else the dialog made for the options' type) on the given tab with the report's options, and
+    ''' else the dialog made for the options' type whose name is nearest the report's, else the base
+    ''' dialog: period and title) on the
+    ''' given tab with the report's options, and
     ''' rebuilds the report over the options it gives back when it closes with OK.
     ''' </summary>
     Protected Sub ShowCustomize_Base(ByVal eTab As eTabIndex, ByVal iUserTabIndex As Integer, ByVal displayOptions As Object, Optional ByRef selectControl As Object = Nothing)
         Dim dlgType As Type = Me.GetType().Assembly.GetType(Me.GetType().Namespace & ".DlgCR" & Me.GetType().Name.Substring(3), False, True)
-        If dlgType Is Nothing AndAlso displayOptions IsNot Nothing Then dlgType = Me.GetType().Assembly.GetTypes().FirstOrDefault(Function(t) GetType(BaseDlgReportCustomize).IsAssignableFrom(t) AndAlso t.GetConstructors().Any(Function(c) c.GetParameters().Length > 0 AndAlso c.GetParameters()(0).ParameterType Is displayOptions.GetType()))
-        If dlgType Is Nothing Then Return
+        Dim report As String = Me.GetType().Name.Substring(3)
+        If dlgType Is Nothing AndAlso displayOptions IsNot Nothing Then dlgType = Me.GetType().Assembly.GetTypes().Where(Function(t) GetType(BaseDlgReportCustomize).IsAssignableFrom(t) AndAlso t.GetConstructors().Any(Function(c) c.GetParameters().Length > 0 AndAlso c.GetParameters()(0).ParameterType Is displayOptions.GetType())).
+            OrderByDescending(Function(t) Enumerable.Range(0, Math.Min(report.Length, t.Name.Length - 5)).TakeWhile(Function(i) Char.ToLower(report(i)) = Char.ToLower(t.Name(i + 5))).Count()).ThenBy(Function(t) t.Name).FirstOrDefault()
         Dim dlgObject As Object = Nothing
-        For Each ctor As Reflection.ConstructorInfo In dlgType.GetConstructors()
+        If dlgType Is Nothing Then dlgObject = New BaseDlgReportCustomize(displayOptions, False, False, True, eTab, iUserTabIndex)
+        For Each ctor As Reflection.ConstructorInfo In If(dlgObject Is Nothing, dlgType.GetConstructors(), New Reflection.ConstructorInfo() {})
             Dim ps As Reflection.ParameterInfo() = ctor.GetParameters()
             If ps.Length > 0 AndAlso displayOptions IsNot Nothing AndAlso ps(0).ParameterType.IsInstanceOfType(displayOptions) Then
                 Dim args(ps.Length - 1) As Object
@@ -307,7 +311,7 @@ Public Class BaseReports
                 Exit For
             End If
         Next
-        If dlgObject Is Nothing Then dlgObject = Activator.CreateInstance(dlgType)
+        If dlgObject Is Nothing Then dlgObject = If(dlgType.GetConstructor(Type.EmptyTypes) IsNot Nothing, Activator.CreateInstance(dlgType), New BaseDlgReportCustomize(displayOptions, False, False, True, eTab, iUserTabIndex))
         Using dlg As Form = CType(dlgObject, Form)
             Dim baseDlg As BaseDlgReportCustomize = TryCast(dlg, BaseDlgReportCustomize)
             If baseDlg IsNot Nothing Then
@@ -320,9 +324,9 @@ Public Class BaseReports
                 If customize IsNot Nothing Then
                     customize.UpdateReportParameters()
                     Dim changed As Object = customize.GetObjectToSerialize()
-                    If changed IsNot Nothing Then SetParam(changed)
+                    If changed IsNot Nothing Then CType(Me, IReportForm).SetParam(changed)
                 End If
-                UpdateReport()
+                CType(Me, IReportForm).UpdateReport()
             End If
         End Using
     End Sub

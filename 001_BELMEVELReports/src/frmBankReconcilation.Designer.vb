@@ -45,7 +45,7 @@ Partial Class frmBankReconcilation
         Me.cmdSave.ACol = Nothing
         Me.cmdSave.BoderColor = System.Drawing.SystemColors.Control
         Me.cmdSave.ButtonColor = System.Drawing.SystemColors.Control
-        Me.cmdSave.DataBindings.Add(New System.Windows.Forms.Binding("ACol", Nothing, "ACol"))
+        Me.cmdSave.DataBindings.Add(New System.Windows.Forms.Binding("ACol", Global.BELMEVEL.Reports.My.MySettings.Default, "ACol"))
         Me.cmdSave.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
         Me.cmdSave.ForeColor = System.Drawing.SystemColors.ControlText
         Me.cmdSave.Image = Nothing
@@ -67,7 +67,7 @@ Partial Class frmBankReconcilation
         Me.cmdColumnChooser.ACol = Nothing
         Me.cmdSetting_New.ACol = Nothing
         Me.GridControl1.ContextMenu = Nothing
-        Me.GridControl1.DataBindings.Add(New System.Windows.Forms.Binding("ACol", Nothing, "ACol"))
+        Me.GridControl1.DataBindings.Add(New System.Windows.Forms.Binding("ACol", Global.BELMEVEL.Reports.My.MySettings.Default, "ACol"))
         Me.GridControl1.EnableContextMenu = True
         Me.GridControl1.FormGuid = Nothing
         Me.GridControl1.GridVisualStyles = Syncfusion.Windows.Forms.GridVisualStyles.Office2007Blue
@@ -91,7 +91,7 @@ Partial Class frmBankReconcilation
         Me.cmdSetting_New.ACol = Nothing
         Me.grdGT.BaseStylesMap.AddRange(New Syncfusion.Windows.Forms.Grid.GridBaseStylesPair() {New Syncfusion.Windows.Forms.Grid.GridBaseStylesPair("GridFooterRowBaseStyle", CType(resources.GetObject("grdGT.BaseStylesMap"), Syncfusion.Windows.Forms.Grid.GridBaseStyle))})
         Me.grdGT.ContextMenu = Nothing
-        Me.grdGT.DataBindings.Add(New System.Windows.Forms.Binding("ACol", Nothing, "ACol", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged, 0))
+        Me.grdGT.DataBindings.Add(New System.Windows.Forms.Binding("ACol", Global.BELMEVEL.Reports.My.MySettings.Default, "ACol", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged, 0))
         Me.grdGT.DefaultColWidth = 15
         Me.grdGT.EnableContextMenu = True
         Me.grdGT.FormGuid = Nothing

@@ -253,6 +253,7 @@ Partial Public Class frmBankReconcilation
                 ' on the first pass.
                 PutOpeningAmount(PreviousDate, datarow)
                 dBankRow = datarow
+                If .RowCount < datarow Then .RowCount = datarow
                 iBankCol = -1
                 .Item(datarow, ECOL.ID + iBankCol) = vr.ID
                 .Item(datarow, ECOL.VDate + iBankCol) = vr.Date_Renamed
@@ -359,7 +360,7 @@ Partial Public Class frmBankReconcilation
     End Sub
 
     Public Sub ShowCustomize(ByVal eTab As eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements IReportForm.ShowCustomize
-
+        ShowCustomize_Base(eTab, iUserTabIndex, DisplayOptions, selectControl)
     End Sub
 
     Public Function GetDateRange() As String Implements IReportForm.GetDateRange
@@ -389,7 +390,7 @@ Partial Public Class frmBankReconcilation
     ''' With no options supplied, a fresh ParamDayBook is used.
     ''' </summary>
     Public Overloads Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
-        SetParam1(New ParamDayBook)
+        SetParam1(New ParamDayBook With {.FromDate = New Date(Today.Year, 1, 1), .ToDate = Today})
     End Sub
 
     Public Sub SetParam1(ByVal Options As Object) Implements IReportForm.SetParam
@@ -404,8 +405,34 @@ Partial Public Class frmBankReconcilation
         strLedgerXml = DisplayOptions.strLedgerXML
         gDefCurrency = Me.DisplayOptions.DefCurrency
         strTransFilterXml = DisplayOptions.strTransFilterXml
-
+        VoucherData = GetBankVouchers()
     End Sub
+
+    ''' <summary>
+    ''' The bank ledger's lines (DayBookAccKey; else the first ledger of the Bank Accounts group) on
+    ''' the vouchers of the period, oldest first: the other ledger, cheque number, the amount the bank
+    ''' was debited or credited; StoredOpening becomes the bank's balance before the period.
+    ''' </summary>
+    Private Function GetBankVouchers() As Collection.DayBook.VoucherData
+        Dim db As New DBMisc()
+        Dim ledgerID As Object = If(IsNumeric(DisplayOptions.DayBookAccKey), DisplayOptions.DayBookAccKey,
+            db.ExecuteQueryReturnField("SELECT TOP 1 l.ID FROM LEDGER l INNER JOIN [Group] g ON g.GroupID = l.ParentID WHERE g.Name = @p0 ORDER BY l.Name", "Bank Accounts"))
+        Dim data As New Collection.DayBook.VoucherData With {.VoucherRows = New Collection.DayBook.VoucherRowCollection}
+        If ledgerID Is Nothing OrElse IsDBNull(ledgerID) Then Return data
+        StoredOpening = CDec(db.ExecuteQueryReturnField("SELECT ISNULL(SUM(CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END), 0) FROM AccountingAllocations a INNER JOIN Vouchers v ON v.VouchersID = a.VouchersID WHERE v.IsCancelled = 0 AND a.LedgerID = @p0 AND v.VoucherDate < @p1", CInt(ledgerID), DisplayOptions.StartDate))
+        Dim dt As DataTable = db.GetDataTableSQL(
+            "SELECT v.VouchersID, v.VoucherDate, v.EntityType, v.ChequeNumber, a.DeemedPositive, a.Amount, " &
+            "(SELECT TOP 1 l.Name FROM AccountingAllocations o INNER JOIN LEDGER l ON l.ID = o.LedgerID WHERE o.VouchersID = v.VouchersID AND o.LedgerID <> a.LedgerID) AS Particulars " &
+            "FROM AccountingAllocations a INNER JOIN Vouchers v ON v.VouchersID = a.VouchersID " &
+            "WHERE v.IsCancelled = 0 AND a.LedgerID = @p0 AND v.VoucherDate >= @p1 AND v.VoucherDate <= @p2 ORDER BY v.VoucherDate, v.VouchersID",
+            CInt(ledgerID), DisplayOptions.StartDate, DisplayOptions.EndDate)
+        For Each r As DataRow In dt.Rows
+            Dim vr As New Collection.DayBook.VoucherRow With {.ID = CInt(r("VouchersID")), .Date_Renamed = CDate(r("VoucherDate")), .Ledgername = r("Particulars").ToString(), .Vchtype = r("EntityType").ToString(), .ChequeNo = r("ChequeNumber").ToString()}
+            If CBool(r("DeemedPositive")) Then vr.Debit = CDec(r("Amount")) Else vr.Credit = CDec(r("Amount"))
+            data.VoucherRows.Add(vr)
+        Next
+        Return data
+    End Function
 
     Public Function GetWindowID() As String Implements IWindowID.GetWindowID
         Return Me.DisplayOptions.strWindowID

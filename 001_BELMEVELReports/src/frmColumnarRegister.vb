@@ -24,6 +24,16 @@ Partial Public Class frmColumnarRegister
 
     Public DisplayOptions As ParamColumnarRegister
 
+    Public Sub New()
+        InitializeComponent()
+        ' The designer declares the register's grids but never makes them.
+        grd = New GridExtensions.MyGridControl With {.Name = "grd", .Dock = DockStyle.Fill}
+        grdGT = New GridExtensions.MyGridControl With {.Name = "grdGT", .Dock = DockStyle.Bottom, .Height = 24}
+        Controls.Add(grd)
+        Controls.Add(grdGT)
+        Text = GetReportTitle()
+    End Sub
+
     Dim cGrossTotal As Decimal
     Dim sVoucherDetail As String
 
@@ -146,11 +156,54 @@ Partial Public Class frmColumnarRegister
     End Sub
 
     Private Sub ShowCustomize(ByVal eTab As eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements ICustomizable.ShowCustomize
+        SetDisplayOptionSource()
         MyBase.ShowCustomize(eTab, iUserTabIndex, selectControl)
     End Sub
 
+    ''' <summary>
+    ''' One row per voucher of the period (with a line on the options' ledger, when one is set):
+    ''' date, particulars (party or first ledger), voucher type, then a column per ledger the
+    ''' vouchers touch with its amount (debit positive, credit negative); the column totals below.
+    ''' </summary>
     Private Sub ShowGrid()
-
+        Dim lines As DataTable = New DBMisc().GetDataTableSQL(
+            "SELECT v.VouchersID, v.VoucherDate, v.EntityType, ISNULL(v.PartyName, (SELECT TOP 1 l2.Name FROM AccountingAllocations a2 INNER JOIN LEDGER l2 ON l2.ID = a2.LedgerID WHERE a2.VouchersID = v.VouchersID ORDER BY a2.AccountingAllocationsID)) AS Particulars, " &
+            "l.Name, CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END AS Amount " &
+            "FROM Vouchers v INNER JOIN AccountingAllocations a ON a.VouchersID = v.VouchersID INNER JOIN LEDGER l ON l.ID = a.LedgerID " &
+            "WHERE v.IsCancelled = 0 AND v.VoucherDate >= @p0 AND v.VoucherDate <= @p1 " &
+            "AND (ISNULL(@p2, '') = '' OR EXISTS (SELECT 1 FROM AccountingAllocations a3 WHERE a3.VouchersID = v.VouchersID AND CAST(a3.LedgerID AS nvarchar(20)) = @p2)) ORDER BY v.VoucherDate, v.VouchersID",
+            DisplayOptions.StartDate, DisplayOptions.EndDate, If(DisplayOptions.LedgerID, ""))
+        Dim ledgers As String() = lines.Rows.Cast(Of DataRow)().Select(Function(r) r("Name").ToString()).Distinct().OrderBy(Function(n) n).ToArray()
+        Dim vouchers As Integer() = lines.Rows.Cast(Of DataRow)().Select(Function(r) CInt(r("VouchersID"))).Distinct().ToArray()
+        grd.ColCount = ECOL.VType + ledgers.Length
+        grdGT.ColCount = grd.ColCount
+        grd.RowCount = vouchers.Length
+        grdGT.RowCount = 1
+        For r As Integer = 0 To grd.RowCount
+            For c As Integer = 1 To grd.ColCount
+                grd(r, c).CellValue = Nothing
+                If r = 0 Then grdGT(0, c).CellValue = Nothing
+            Next
+        Next
+        grd.Alpha(0, ECOL.VDate) = "Date"
+        grd.Alpha(0, ECOL.PARTICULARS) = "Particulars"
+        grd.Alpha(0, ECOL.VType) = "Vch Type"
+        grd.ColWidth(ECOL.ID) = 0
+        grd.ColWidth(ECOL.PARTICULARS) = 160
+        grdGT.Alpha(0, ECOL.PARTICULARS) = "Grand Total"
+        For c As Integer = 0 To ledgers.Length - 1
+            grd.Alpha(0, ECOL.VType + 1 + c) = ledgers(c)
+        Next
+        For Each r As DataRow In lines.Rows
+            Dim row As Integer = Array.IndexOf(vouchers, CInt(r("VouchersID"))) + 1
+            Dim col As Integer = ECOL.VType + 1 + Array.IndexOf(ledgers, r("Name").ToString())
+            grd.Integer(row, ECOL.ID) = CInt(r("VouchersID"))
+            grd.Date(row, ECOL.VDate) = CDate(r("VoucherDate"))
+            grd.Alpha(row, ECOL.PARTICULARS) = r("Particulars").ToString()
+            grd.Alpha(row, ECOL.VType) = r("EntityType").ToString()
+            grd.Float(row, col) = grd.Float(row, col) + CDec(r("Amount"))
+            grdGT.Float(0, col) = grdGT.Float(0, col) + CDec(r("Amount"))
+        Next
     End Sub
 
     Private Sub grd_LeftColChanged(ByVal sender As Object, ByVal e As GridRowColIndexChangedEventArgs)
@@ -249,12 +302,13 @@ Partial Public Class frmColumnarRegister
         DisplayOptions = New ParamColumnarRegister()
         ' DirectCast throws if ReturnParameter gives back anything other than a
         ' ParamColumnarRegister.
-        DisplayOptions = DirectCast(ReturnParameter(New ParamColumnarRegister()), ParamColumnarRegister)
+        DisplayOptions = DirectCast(ReturnParameter(New ParamColumnarRegister() With {.StartDate = New Date(Today.Year, 1, 1), .EndDate = Today}), ParamColumnarRegister)
     End Sub
 
     Public Sub SetParam(ByVal Options As Object)
         ' CType throws for any other type; passing Nothing leaves DisplayOptions as Nothing.
         DisplayOptions = CType(Options, ParamColumnarRegister)
+        MyBase.Options = Options
     End Sub
 
     Public Sub ResizeToFit() Implements IReportForm.ResizeToFit

@@ -38,7 +38,10 @@ Imports CSLCommon.Interface
         InitializeComponent()
 
         'Add any initialization after the InitializeComponent() call
-
+        ' The designer declares the totals grid but never makes it.
+        grdGT = New GridExtensions.MyGridControl With {.Dock = DockStyle.Bottom, .Height = 24}
+        Controls.Add(grdGT)
+        gcGT = grdGT
     End Sub
 
     ''' <summary>
@@ -295,6 +298,7 @@ Imports CSLCommon.Interface
         ResizeWindowToOptimal()
     End Sub
     Public Sub SetParam(Optional ByVal fileName As String = "") Implements BELMEVEL.IReportForm.SetParam
+        SetParam1(New ParamDayBook With {.FromDate = Today, .ToDate = Today})
     End Sub
 
     Public Sub SetParam1(ByVal Options As Object) Implements BELMEVEL.IReportForm.SetParam

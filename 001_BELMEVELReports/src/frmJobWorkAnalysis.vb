@@ -68,7 +68,7 @@ Partial Public Class frmJobWorkAnalysis
     End Sub
 
     Public Overloads Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
-
+        If DisplayOptions Is Nothing Then DisplayOptions = New ParamJobWorkAnalysis With {.StartDate = New Date(Today.Year, 1, 1), .EndDate = Today}
 
         ' Uniqueness is checked only when all three groups are chosen. If any group is NONE, the
         ' other two are not compared.

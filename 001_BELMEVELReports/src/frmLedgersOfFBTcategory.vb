@@ -411,6 +411,7 @@ Imports Syncfusion.Windows.Forms.Grid
 #Region "Setting and Updating data and parameter"
 
 	Public Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
+        SetParam(New ParamLedgersOfFBTcategory With {.FromDate = New Date(Today.Year, 1, 1), .ToDate = Today})
 	End Sub
 
     ''' <summary>
@@ -510,8 +511,23 @@ End Class
     Public Overrides Sub Reset()
 
     End Sub
+    ''' <summary>The first and last day of the period: the options' StartDate and EndDate.</summary>
     Public Property FromDate As Object
+        Get
+            Return StartDate
+        End Get
+        Set(ByVal value As Object)
+            StartDate = CDate(value)
+        End Set
+    End Property
     Public Property ToDate As Object
+        Get
+            Return EndDate
+        End Get
+        Set(ByVal value As Object)
+            EndDate = CDate(value)
+        End Set
+    End Property
 End Class
 #End Region
 
@@ -541,7 +557,7 @@ End Class
     Private Function PutLedgersOfFBTcategoryData() As Collection.FBT.VoucherData
         'Fill other Details
         Dim data As BELMEVEL.Reports.Collection.FBT.VoucherData = Collection.FBT.VoucherData.GetVoucherData(DisplayOptions.CategoryID, DisplayOptions.FromDate, DisplayOptions.ToDate)
-
+        If data.VoucherRows Is Nothing Then data.VoucherRows = New Collection.FBT.VoucherRowCollection
         Return data
     End Function
 End Class

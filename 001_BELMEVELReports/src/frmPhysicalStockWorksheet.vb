@@ -37,7 +37,9 @@ Public Class frmPhysicalStockWorksheet
         InitializeComponent()
 
         'Add any initialization after the InitializeComponent() call
-
+        ' The designer declares the worksheet's grid but never makes it.
+        grd = New Global.GridExtensions.MyGridControl With {.Dock = DockStyle.Fill}
+        pnlGridContainer.Controls.Add(grd)
     End Sub
 
     Public Function GetWindowID() As String Implements BELMEVEL.IWindowID.GetWindowID

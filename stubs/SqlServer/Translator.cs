@@ -192,7 +192,27 @@ namespace SqlServer
                 }
                 o.Add(k);
             }
-            return o;
+            return WrapCompoundOrderBy(o);
+        }
+
+        // SQLite orders a UNION only by its result columns: a SELECT ... UNION ... ORDER BY
+        // <expression> becomes SELECT * FROM (SELECT ... UNION ...) ORDER BY <expression>.
+        static List<Tok> WrapCompoundOrderBy(List<Tok> o)
+        {
+            if (o.Count == 0 || !o[0].Is("SELECT")) return o;
+            int depth = 0, union = -1, order = -1;
+            for (int i = 0; i < o.Count; i++)
+            {
+                if (o[i].IsOp("(")) depth++;
+                else if (o[i].IsOp(")")) depth--;
+                else if (depth == 0 && o[i].Is("UNION")) union = i;
+                else if (depth == 0 && o[i].Is("ORDER") && union >= 0) order = i;
+            }
+            if (order < 0 || !o.Skip(order).Any(x => x.IsOp("("))) return o;
+            var w = new List<Tok> { Raw("SELECT"), Op("*"), Raw("FROM"), Op("(") };
+            w.AddRange(o.GetRange(0, order)); w.Add(Op(")"));
+            w.AddRange(o.GetRange(order, o.Count - order));
+            return w;
         }
 
         /// <summary>T-SQL's select items "alias = expression" become "expression AS alias".</summary>

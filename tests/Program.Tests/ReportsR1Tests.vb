@@ -121,7 +121,7 @@ Public Class ReportsR1Tests
     End Function
 
     ''' <summary>The text of each row of grid's columns, joined by blanks.</summary>
-    Private Shared Function Rows(ByVal grid As GridExtensions.MyGridControl, ByVal ParamArray cols() As Integer) As String()
+    Private Shared Function Rows(ByVal grid As Syncfusion.Windows.Forms.Grid.GridControl, ByVal ParamArray cols() As Integer) As String()
         Return Enumerable.Range(1, grid.RowCount).Select(Function(r) String.Join(" ", cols.Select(Function(c) grid(r, c).Text))).Where(Function(s) s.Trim() <> "").ToArray()
     End Function
 
@@ -135,6 +135,39 @@ Public Class ReportsR1Tests
                      Customize(main, Sub(dlg) Period(dlg, New Date(2026, 12, 1), New Date(2026, 12, 31)))
                      Assert.Equal(New String() {"C-1 25000", "P-1 10000", "R-1 12000", "J-2 20000"}, Rows(Grid(report, "grd"), 9, 10))
                      Assert.Equal(67000D, Grid(report, "grdGT").Float(0, 11))
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub R2BankReconciliationListsTheBankLedgersLinesOfThePeriod()
+        WithMain(Sub(main)
+                     Dim report As IReportForm = CType(Open("BankReconcilation"), IReportForm)
+                     report.SetParam(New ParamDayBook With {.FromDate = New Date(2026, 12, 1), .ToDate = New Date(2026, 12, 31)})
+                     report.UpdateReport()
+                     Assert.Equal(New String() {"Cash 25000.0000 0", "Rent 0 10000.0000", "Ravi Traders 12000.0000 0"}, Rows(CType(Field(report, "GridControl1"), Syncfusion.Windows.Forms.Grid.GridControl), 2, 7, 8).Select(Function(x) x.Trim()).ToArray())
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub R14ColumnarRegisterHasAColumnPerLedgerWithItsTotal()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("ColumnarRegister")
+                     Customize(main, Sub(dlg) Period(dlg, New Date(2026, 12, 1), New Date(2026, 12, 31)))
+                     Dim grd As GridExtensions.MyGridControl = Grid(report, "grd")
+                     Dim cash As Integer = Enumerable.Range(5, grd.ColCount - 4).Single(Function(c) grd(0, c).Text = "Cash")
+                     Assert.Equal(4, Rows(grd, 3).Length)
+                     Assert.Equal(-25000D, Grid(report, "grdGT").Float(0, cash))
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReportsThatThrewOpenInTheMainWindow()
+        WithMain(Sub(main)
+                     For Each name As String In {"FormReconcilation", "PhysicalStockWorksheet", "JobWorkAnalysis", "LedgersOfFBTcategory"}
+                         Dim report As Form = Open(name)
+                         Application.DoEvents()
+                         Assert.True(report.Visible AndAlso report.MdiParent Is main, name)
+                     Next
                  End Sub)
     End Sub
 End Class

@@ -30,6 +30,19 @@ Namespace My
                 Me("ReportViewer") = value
             End Set
         End Property
+
+        ''' <summary>The value the bank reconciliation's designer binds its buttons' and grids' ACol to.</summary>
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("")> _
+        Public Property ACol() As String
+            Get
+                Return CType(Me("ACol"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("ACol") = value
+            End Set
+        End Property
     End Class
 
     <Global.Microsoft.VisualBasic.HideModuleNameAttribute(), _

@@ -1310,3 +1310,12 @@ GO
 CREATE PROCEDURE usp_RCP_GroupList_Get @ExcludeLedger bit, @bShowNotAvailableGroup bit AS
 SELECT GroupID, Name FROM [Group] ORDER BY Name
 GO
+-- The classes the bank reconciliation by class (frmFormReconcilation) reads its opening bank amount from.
+CREATE VIEW classes AS SELECT CostCentreClassID AS cls_id, Name AS cls_name, CAST(0 AS decimal(18,4)) AS BankAmount FROM CostCentreClass
+GO
+-- The chart of accounts the bank reconciliation's options dialog (DlgCRBankReconcilie) lists ledgers
+-- from: groups (bs_is) and the ledgers under them (bs_is_a_c).
+CREATE VIEW bs_is AS SELECT GroupID AS bsikey, 0 AS unique_key, Name AS groupname FROM [Group]
+GO
+CREATE VIEW bs_is_a_c AS SELECT ID AS bsi_key, 0 AS bsi_unique_key, ParentID AS bsi_group_key, Name AS bsi_name FROM LEDGER
+GO

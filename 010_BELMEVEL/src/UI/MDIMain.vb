@@ -669,6 +669,14 @@ eh:
 
 #End Region
 
+    ''' <summary>The report grids the main window's grid commands (customize, print, export) act on, as the reports register them.</summary>
+    Friend ReadOnly CustomizableGrids As New List(Of Control)
+
+    ''' <summary>A report registers its grid with the main window's grid commands.</summary>
+    Public Sub AddDataGridCustomization(ByVal grid As Control)
+        If Not CustomizableGrids.Contains(grid) Then CustomizableGrids.Add(grid)
+    End Sub
+
 #Region "Form Closed"
     Private Sub MDIMain_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
         On Error GoTo eh
