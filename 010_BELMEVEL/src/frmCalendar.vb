@@ -12,18 +12,55 @@ Public Class frmCalendar
     Private Sub frmCalendar_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.ButtonDay.Enabled = False
 
+        ' The company's appointments (Scheduling), which SchedulerStorage2 shows.
+        Me.SchedulingTableAdapter.Connection = New System.Data.SqlClient.SqlConnection(SqlClientConnectionString(GetDatabase()))
+        Me.SchedulingTableAdapter.Fill(Me.SchedulingDataSet.Scheduling)
+        SchedulerControl1.GoToToday()
+
         ' One handler serves all three events. Any insert, change or delete in SchedulerStorage2,
         ' the storage SchedulerControl1 shows, refills SchedulingDataSet.
         AddHandler SchedulerStorage2.AppointmentsInserted, AddressOf OnApptChangedInsertedDeleted
         AddHandler SchedulerStorage2.AppointmentsChanged, AddressOf OnApptChangedInsertedDeleted
         AddHandler SchedulerStorage2.AppointmentsDeleted, AddressOf OnApptChangedInsertedDeleted
+        AddHandler SchedulerStorage2.AppointmentsInserted, AddressOf AddReminders
 
         ' Brings the view buttons into line with the view the designer starts in, which is
         ' Timeline.
         Call SchedulerControl1_ActiveViewChanged(sender, New System.EventArgs)
     End Sub
 
+    ''' <summary>
+    ''' Each new appointment becomes a reminder task (004 ScheduledTasks) that the main window
+    ''' shows when the appointment starts.
+    ''' </summary>
+    Private Sub AddReminders(ByVal sender As Object, ByVal e As PersistentObjectsEventArgs)
+        Using tasks As New ScheduledTasks
+            For Each apt As Appointment In e.Objects
+                Dim items As New DSTasks
+                Dim task As DSTasks.TasksRow = items.Tasks.NewTasksRow()
+                task.TaskName = apt.Subject & " (" & apt.Start.ToString("g") & ")"
+                task.Type = TaskType.TaskNormal
+                task.Comment = apt.Location
+                items.Tasks.AddTasksRow(task)
+                Dim trigger As DSTasks.TriggersRow = items.Triggers.NewTriggersRow()
+                trigger.ID = 0 ' the Triggers table numbers it
+                trigger.TaskName = task.TaskName
+                trigger.Type = TaskExec.AtTime
+                trigger.Enabled = True
+                trigger.StartTime = apt.Start
+                items.Triggers.AddTriggersRow(trigger)
+                Try
+                    tasks.AddTask(task)
+                Catch ex As DuplicateTaskException
+                    ' The same appointment again: its reminder is there already.
+                End Try
+            Next
+        End Using
+    End Sub
+
     Private Sub OnApptChangedInsertedDeleted(ByVal sender As Object, ByVal e As PersistentObjectsEventArgs)
+        ' The storage wrote the appointment to its row: the row goes to the database first.
+        Me.SchedulingTableAdapter.Update(Me.SchedulingDataSet.Scheduling)
         ' ClearBeforeFill is True, so this replaces the table's rows rather than appending
         ' duplicates.
         Me.SchedulingTableAdapter.Fill(Me.SchedulingDataSet.Scheduling)
