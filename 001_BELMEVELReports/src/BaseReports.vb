@@ -322,7 +322,12 @@ Public Class BaseReports
             If customize IsNot Nothing Then customize.UpdateControls(displayOptions)
             If dlg.ShowDialog(Me) = DialogResult.OK Then
                 If customize IsNot Nothing Then
-                    customize.UpdateReportParameters()
+                    Try
+                        customize.UpdateReportParameters()
+                    Catch ex As BELMEVELException
+                        MessageBox.Show(Me, ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        Return
+                    End Try
                     Dim changed As Object = customize.GetObjectToSerialize()
                     If changed IsNot Nothing Then CType(Me, IReportForm).SetParam(changed)
                 End If

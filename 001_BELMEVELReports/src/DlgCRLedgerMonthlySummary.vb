@@ -20,6 +20,7 @@ Public Class DlgCRLedgerMonthlySummary
       Optional ByVal iUserTabIndex As Integer = 0, _
       Optional ByVal selectControl As Object = Nothing)
 
+    MyBase.New(prop, strWindowID, bFontTab, bChartTab, bDateTab, eTab, iUserTabIndex, selectControl)
     ' This call is required by the Windows Form Designer.
     InitializeComponent()
     DisplayOptions = prop

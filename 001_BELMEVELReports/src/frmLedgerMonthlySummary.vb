@@ -57,8 +57,49 @@ Public Class frmLedgerMonthlySummary
 
 #Region " User Defined Function "
 
+    ''' <summary>
+    ''' The ledger (or the ledgers of the group) named by the options' LedgerName, month by month
+    ''' over the period: the opening balance, each month's debits, credits and closing balance (debit
+    ''' positive), and the period's totals below.
+    ''' </summary>
     Private Sub ShowGrid()
-
+        Const where As String = "FROM AccountingAllocations a INNER JOIN Vouchers v ON v.VouchersID = a.VouchersID INNER JOIN LEDGER l ON l.ID = a.LedgerID LEFT JOIN [Group] g ON g.GroupID = l.ParentID " &
+            "WHERE v.IsCancelled = 0 AND v.IsOptional = 0 AND (l.Name = @p0 OR g.Name = @p0 OR g.ParentID IN (SELECT GroupID FROM [Group] WHERE Name = @p0)) "
+        Dim db As New DBMisc()
+        Dim closing As Decimal = CDec(db.ExecuteQueryReturnField("SELECT ISNULL(SUM(CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END), 0) " & where & "AND v.VoucherDate < @p1", DisplayOptions.LedgerName, DisplayOptions.StartDate))
+        Dim lines As DataTable = db.GetDataTableSQL("SELECT v.VoucherDate, a.Amount, a.DeemedPositive " & where & "AND v.VoucherDate >= @p1 AND v.VoucherDate <= @p2", DisplayOptions.LedgerName, DisplayOptions.StartDate, DisplayOptions.EndDate)
+        Dim months As New List(Of Date)
+        Dim m As New Date(DisplayOptions.StartDate.Year, DisplayOptions.StartDate.Month, 1)
+        While m <= DisplayOptions.EndDate
+            months.Add(m)
+            m = m.AddMonths(1)
+        End While
+        grd.ColCount = 4
+        grdGT.ColCount = 4
+        grd.RowCount = months.Count + 1
+        grdGT.RowCount = 1
+        grd.Alpha(0, 1) = "Particulars" : grd.Alpha(0, 2) = "Debit" : grd.Alpha(0, 3) = "Credit" : grd.Alpha(0, 4) = "Closing Balance"
+        grd.ColWidth(1) = 140
+        grd.Alpha(1, 1) = "Opening Balance"
+        grd.Float(1, 4) = closing
+        Dim drTotal, crTotal As Decimal
+        For i As Integer = 0 To months.Count - 1
+            Dim month As Date = months(i)
+            Dim inMonth = lines.Rows.Cast(Of DataRow)().Where(Function(r) CDate(r("VoucherDate")).Year = month.Year AndAlso CDate(r("VoucherDate")).Month = month.Month)
+            Dim dr As Decimal = inMonth.Where(Function(r) CBool(r("DeemedPositive"))).Sum(Function(r) CDec(r("Amount")))
+            Dim cr As Decimal = inMonth.Where(Function(r) Not CBool(r("DeemedPositive"))).Sum(Function(r) CDec(r("Amount")))
+            closing += dr - cr
+            drTotal += dr
+            crTotal += cr
+            grd.Alpha(i + 2, 1) = month.ToString("MMMM yyyy")
+            grd.Float(i + 2, 2) = dr
+            grd.Float(i + 2, 3) = cr
+            grd.Float(i + 2, 4) = closing
+        Next
+        grdGT.Alpha(0, 1) = "Grand Total"
+        grdGT.Float(0, 2) = drTotal
+        grdGT.Float(0, 3) = crTotal
+        grdGT.Float(0, 4) = closing
     End Sub
 
     ''' <summary>
@@ -153,7 +194,7 @@ Public Class frmLedgerMonthlySummary
 #Region " I Report Form "
 
     Public Overloads Sub RefreshReport(ByVal sender As Object) Implements IReportForm.RefreshReport
-
+        UpdateReport()
     End Sub
 
 #End Region
@@ -161,7 +202,7 @@ Public Class frmLedgerMonthlySummary
 #Region " ICustomizable "
 
     Private Overloads Sub ShowCustomize(ByVal eTab As BELMEVEL.eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements BELMEVEL.ICustomizable.ShowCustomize
-
+        ShowCustomize_Base(eTab, iUserTabIndex, DisplayOptions, selectControl)
     End Sub
 
 #End Region
@@ -184,9 +225,12 @@ Public Class frmLedgerMonthlySummary
 
     Public Overloads Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
         Me.SetupReportParam("", "") 'Load from XMLFile
+        If DisplayOptions Is Nothing Then SetParam(If(Options, New ParamLedgerMonthlySummary With {.LedgerName = SQL.Group.CASH, .StartDate = New Date(Today.Year, 1, 1), .EndDate = Today}))
     End Sub
 
     Public Overloads Sub SetParam(ByVal Options As Object) Implements IReportForm.SetParam
+        DisplayOptions = CType(Options, ParamLedgerMonthlySummary)
+        MyBase.Options = Options
     End Sub
 
     Public Sub ResizeToFit() Implements IReportForm.ResizeToFit
@@ -194,11 +238,12 @@ Public Class frmLedgerMonthlySummary
     End Sub
 
     Public Overloads Sub UpdateReport() Implements IReportForm.UpdateReport
-
+        Text = GetReportTitle()
+        ShowGrid()
     End Sub
 
     Public Function GetReportTitle() As String Implements IReportForm.GetReportTitle
-
+        Return "Monthly Summary: " & DisplayOptions.LedgerName
     End Function
 
     Public Function GetDateRange() As String Implements IReportForm.GetDateRange
@@ -210,7 +255,7 @@ Public Class frmLedgerMonthlySummary
     End Function
 
     Public Function GetGrids() As Syncfusion.Windows.Forms.Grid.GridControl() Implements IReportForm.GetGrids
-
+        Return New Syncfusion.Windows.Forms.Grid.GridControl() {grd, grdGT}
     End Function
 
     Protected Overloads Overrides Function GetXML() As String

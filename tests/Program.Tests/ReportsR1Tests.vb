@@ -19,19 +19,14 @@ Public Class ReportsR1Tests
     End Sub
 
     ''' <summary>
-    ''' ReportCo: Capital 50000 brought in as cash on 20-Dec-2025; in Nov/Dec 2026 rent 3000 and
+    ''' ReportCo (the new company's own groups, and Main Cash under Cash-in-hand): Capital 50000 brought in as cash on 20-Dec-2025; in Nov/Dec 2026 rent 3000 and
     ''' furniture 7000 paid from the bank, Ravi pays 12000 into the bank, sales of 20000 to Ravi,
     ''' 25000 cash to the bank, 4000 cash to Mehta.
     ''' </summary>
     Private Shared Function CreateCompany() As Boolean
         db.CreateCompanyDatabase("ReportCo")
-        db.Execute("ReportCo",
-            "INSERT INTO [Group] (Name, ParentID) VALUES ('Capital Account', 0), ('Current Assets', 0), ('Fixed Assets', 0), ('Sales Accounts', 0), ('Indirect Expenses', 0), ('Current Liabilities', 0)",
-            "INSERT INTO [Group] (Name, ParentID) SELECT 'Cash-in-hand', GroupID FROM [Group] WHERE Name = 'Current Assets'",
-            "INSERT INTO [Group] (Name, ParentID) SELECT 'Bank Accounts', GroupID FROM [Group] WHERE Name = 'Current Assets'",
-            "INSERT INTO [Group] (Name, ParentID) SELECT 'Sundry Debtors', GroupID FROM [Group] WHERE Name = 'Current Assets'",
-            "INSERT INTO [Group] (Name, ParentID) SELECT 'Sundry Creditors', GroupID FROM [Group] WHERE Name = 'Current Liabilities'")
-        For Each l As String() In {({"Cash", "Cash-in-hand"}), ({"State Bank", "Bank Accounts"}), ({"Rent", "Indirect Expenses"}), ({"Sales", "Sales Accounts"}),
+        db.Execute("ReportCo", "INSERT INTO [Group] (Name, ParentID, Nature) SELECT 'Main Cash', GroupID, Nature FROM [Group] WHERE Name = 'Cash-in-hand'")
+        For Each l As String() In {({"Cash", "Main Cash"}), ({"State Bank", "Bank Accounts"}), ({"Rent", "Indirect Expenses"}), ({"Sales", "Sales Accounts"}),
                                    ({"Ravi Traders", "Sundry Debtors"}), ({"Capital", "Capital Account"}), ({"Furniture", "Fixed Assets"}), ({"Mehta Supplies", "Sundry Creditors"})}
             db.ExecuteWith("ReportCo", "INSERT INTO LEDGER (Name, ParentID) SELECT @name, GroupID FROM [Group] WHERE Name = @group", l(0), l(1))
         Next
@@ -168,6 +163,19 @@ Public Class ReportsR1Tests
                          Application.DoEvents()
                          Assert.True(report.Visible AndAlso report.MdiParent Is main, name)
                      Next
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub R6LedgerMonthlySummaryF12ChangesItsLedgerAndPeriod()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("LedgerMonthlySummary")
+                     Customize(main, Sub(dlg)
+                                         Period(dlg, New Date(2026, 11, 1), New Date(2026, 12, 31))
+                                         CType(Field(dlg, "CboLedgerName"), BELMEVEL.UI.Controls.AutoCompleteCombo).ComboValue = "Main Cash"
+                                     End Sub)
+                     Assert.Equal(New String() {"Opening Balance   50000", "November 2026 0 4000 46000", "December 2026 0 25000 21000"}, Rows(Grid(report, "grd"), 1, 2, 3, 4))
+                     Assert.Equal(29000D, Grid(report, "grdGT").Float(0, 3))
                  End Sub)
     End Sub
 End Class

@@ -1318,11 +1318,13 @@ GO
 CREATE VIEW bs_is AS SELECT GroupID AS bsikey, 0 AS unique_key, Name AS groupname FROM [Group]
 GO
 CREATE VIEW bs_is_a_c AS SELECT ID AS bsi_key, 0 AS bsi_unique_key, ParentID AS bsi_group_key, Name AS bsi_name FROM LEDGER
+GO
 -- w10 (010 shell and 004 core): the scheduled tasks and their triggers (004 ScheduledTasks, DSTasks), the
 -- reminders the calendar's appointments make and the main window's timer runs.
 CREATE TABLE Tasks (TaskName nvarchar(255) NOT NULL PRIMARY KEY, ID int NULL, Type int NULL, Comment nvarchar(1000) NULL, AccountInformation nvarchar(255) NULL, ApplicationName nvarchar(255) NULL, Creator nvarchar(255) NULL, Flags nvarchar(255) NULL, IsSystem bit NULL, Parameters varbinary(max) NULL, Priority int NULL, TaskFlags int NULL, WorkingDirectory nvarchar(255) NULL)
 GO
 CREATE TABLE Triggers (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, TaskName nvarchar(255) NOT NULL, Type int NULL, Enabled bit NULL, StartTime datetime NULL, LastTimeShown datetime NULL, BeginDate datetime NULL, EndDate datetime NULL, [Count] int NULL, Days int NULL, DaysInterval int NULL, DaysOfTheWeek int NULL, Flags int NULL, Months int NULL, RandomSecondsInterval int NULL, SecondsDuration float NULL, SecondsInterval float NULL, WeeksInterval int NULL, WhichWeek int NULL)
+GO
 -- w18 (003 payroll): the payroll masters (employees and their class history, categories, departments,
 -- grades, locations, weekly offs, leave and loan types), allowance/deduction heads with their formulas
 -- and slabs, employee loans with their repayments, daily attendance (D_Attendance_Daily, written by
@@ -1425,6 +1427,7 @@ INSERT INTO tblRightsMenus (fldID, fldText, fldFeature, fldEvent, fldParentMenu)
 ('{65B9CC8B-DF5C-4006-8635-C0788AC03C2F}', 'Weekly Off', 'WeeklyOff', 'frmPayrollMasters', 'mnuPayrollMasters'),
 ('{ec557fff-ef57-4461-a20f-1fde26e61b8a}', 'Holiday Calendar', 'HolidayMaster', 'frmPayrollMasters', 'mnuPayrollMasters'),
 ('{9036BEF8-C366-4fa9-8BCF-25B64394DCBB}', 'Pay Slip', '', 'frmPaySlip', 'mnuPayrollSetup')
+GO
 -- w11 (a new company's own data, issue 11 item 2): the primary account groups and their usual sub-groups, and
 -- the primary voucher types with their kinds.
 -- Account groups ([Group]): GroupID is the group's position index as the code numbers it (013 General1
