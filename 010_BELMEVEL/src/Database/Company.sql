@@ -1364,11 +1364,29 @@ GO
 CREATE TABLE FBTCategory (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, Section nvarchar(50) NULL, PaymentCode nvarchar(50) NULL)
 GO
 CREATE TABLE FBTCategoryRate (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, MasterID int NULL, AssesseeCategory nvarchar(255) NULL, ApplicableFrom nvarchar(50) NULL, EligiblePercentage nvarchar(50) NULL)
+-- w16 (001 reports R1-R23): the lists the report options dialogs fill (ledgers of a group, or all
+-- with -1; groups).
+CREATE PROCEDURE usp_RCP_DayBook_Get @iGroupID int AS
+SELECT ID, Name FROM LEDGER WHERE @iGroupID = -1 OR ParentID = @iGroupID ORDER BY Name
+GO
+CREATE PROCEDURE usp_RCP_GroupList_Get @ExcludeLedger bit, @bShowNotAvailableGroup bit AS
+SELECT GroupID, Name FROM [Group] ORDER BY Name
+GO
+-- The classes the bank reconciliation by class (frmFormReconcilation) reads its opening bank amount from.
+CREATE VIEW classes AS SELECT CostCentreClassID AS cls_id, Name AS cls_name, CAST(0 AS decimal(18,4)) AS BankAmount FROM CostCentreClass
+GO
+-- The chart of accounts the bank reconciliation's options dialog (DlgCRBankReconcilie) lists ledgers
+-- from: groups (bs_is) and the ledgers under them (bs_is_a_c).
+CREATE VIEW bs_is AS SELECT GroupID AS bsikey, 0 AS unique_key, Name AS groupname FROM [Group]
+GO
+CREATE VIEW bs_is_a_c AS SELECT ID AS bsi_key, 0 AS bsi_unique_key, ParentID AS bsi_group_key, Name AS bsi_name FROM LEDGER
+GO
 -- w10 (010 shell and 004 core): the scheduled tasks and their triggers (004 ScheduledTasks, DSTasks), the
 -- reminders the calendar's appointments make and the main window's timer runs.
 CREATE TABLE Tasks (TaskName nvarchar(255) NOT NULL PRIMARY KEY, ID int NULL, Type int NULL, Comment nvarchar(1000) NULL, AccountInformation nvarchar(255) NULL, ApplicationName nvarchar(255) NULL, Creator nvarchar(255) NULL, Flags nvarchar(255) NULL, IsSystem bit NULL, Parameters varbinary(max) NULL, Priority int NULL, TaskFlags int NULL, WorkingDirectory nvarchar(255) NULL)
 GO
 CREATE TABLE Triggers (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, TaskName nvarchar(255) NOT NULL, Type int NULL, Enabled bit NULL, StartTime datetime NULL, LastTimeShown datetime NULL, BeginDate datetime NULL, EndDate datetime NULL, [Count] int NULL, Days int NULL, DaysInterval int NULL, DaysOfTheWeek int NULL, Flags int NULL, Months int NULL, RandomSecondsInterval int NULL, SecondsDuration float NULL, SecondsInterval float NULL, WeeksInterval int NULL, WhichWeek int NULL)
+GO
 -- w18 (003 payroll): the payroll masters (employees and their class history, categories, departments,
 -- grades, locations, weekly offs, leave and loan types), allowance/deduction heads with their formulas
 -- and slabs, employee loans with their repayments, daily attendance (D_Attendance_Daily, written by
@@ -1474,6 +1492,7 @@ INSERT INTO tblRightsMenus (fldID, fldText, fldFeature, fldEvent, fldParentMenu)
 -- w14 (012 voucher entry): a voucher's attached files, kept under the voucher's Guid (012 frmAttachments,
 -- frmDisplayAttachments): file name, extension, the file's path and a description.
 CREATE TABLE ATTACHMENTS (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, GUID nvarchar(50) NULL, FILENAME nvarchar(255) NULL, EXTENSION nvarchar(20) NULL, SERVERFILENAME nvarchar(1000) NULL, DESCRIPTION nvarchar(255) NULL)
+GO
 -- w11 (a new company's own data, issue 11 item 2): the primary account groups and their usual sub-groups, and
 -- the primary voucher types with their kinds.
 -- Account groups ([Group]): GroupID is the group's position index as the code numbers it (013 General1

@@ -266,6 +266,7 @@ Partial Public Class MDIMain
         VouchersGallery
         Help
         Search
+        Customize
     End Enum
 
     Private Sub MDIMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
@@ -384,6 +385,10 @@ Partial Public Class MDIMain
         'Alt T
         kb = New HotKey(Keys.T, True, False, False, True)
         kb.Tag = Accelerators.VouchersGallery
+        Me.RegisterHotKey(kb)
+        'F12: the active report's options dialog
+        kb = New HotKey(Keys.F12, False, False, False, True)
+        kb.Tag = Accelerators.Customize
         Me.RegisterHotKey(kb)
     End Sub
 
@@ -678,12 +683,22 @@ eh:
         Select Case accl
             Case Accelerators.Home
                 ShowHomePage(sender, New System.EventArgs)
+            Case Accelerators.Customize
+                If TypeOf ActiveMdiChild Is ICustomizable Then CType(ActiveMdiChild, ICustomizable).ShowCustomize(eTabIndex.DISPLAY)
             Case Else
                 ProcessNavigateCommand(accl)
         End Select
     End Sub
 
 #End Region
+
+    ''' <summary>The report grids the main window's grid commands (customize, print, export) act on, as the reports register them.</summary>
+    Friend ReadOnly CustomizableGrids As New List(Of Control)
+
+    ''' <summary>A report registers its grid with the main window's grid commands.</summary>
+    Public Sub AddDataGridCustomization(ByVal grid As Control)
+        If Not CustomizableGrids.Contains(grid) Then CustomizableGrids.Add(grid)
+    End Sub
 
 #Region "Form Closed"
     Private Sub MDIMain_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
