@@ -1481,4 +1481,11 @@ INSERT INTO VoucherTypes (VoucherTypesID, VoucherTypesAbbr, Name) VALUES
  (20, 'Rev Jrnl', 'Reversing Journal'), (21, 'Sales Order', 'Sales Order'), (22, 'Sales Plan', 'Sales Plan'), (23, 'Stk Jrnl', 'Stock Journal'),
  (24, 'Jrnl', 'TDS Journal'), (25, 'Pymt', 'TDS Payment'), (26, 'Stk Jrnl', 'Manufacturing Journal')
 SET IDENTITY_INSERT VoucherTypes OFF
+-- w16 (001 reports R1-R23): the lists the report options dialogs fill (ledgers of a group, or all
+-- with -1; groups).
+CREATE PROCEDURE usp_RCP_DayBook_Get @iGroupID int AS
+SELECT ID, Name FROM LEDGER WHERE @iGroupID = -1 OR ParentID = @iGroupID ORDER BY Name
+GO
+CREATE PROCEDURE usp_RCP_GroupList_Get @ExcludeLedger bit, @bShowNotAvailableGroup bit AS
+SELECT GroupID, Name FROM [Group] ORDER BY Name
 GO
