@@ -56,15 +56,24 @@ Partial Public Class DlgCRStockVoucher
         Try
 
             Dim stockvoucher_params As ParamStockVoucher = CType(prop, ParamStockVoucher)
+            DisplayOptions = stockvoucher_params
+            ReportsCore.modDeclare.FillStockItemCombo(cboStockItemName)
+            cboStockItemName.ItemDataLong = stockvoucher_params.StockItemID
+            chkShowGoodInwards.Checked = Not stockvoucher_params.OnlyOutwardEntries
+            chkShowGoodOutwards.Checked = Not stockvoucher_params.OnlyInwardEntries
 
-        Catch
+        Catch ex As Exception
+            Console.WriteLine("DBG " & ex.ToString())
         End Try
 
     End Sub
 
+    ''' <summary>The chosen stock item, and inward or outward entries only when the other is unticked.</summary>
     Public Sub UpdateReportParameters() Implements BELMEVEL.IReportCustomizeDialog.UpdateReportParameters
         Try
-
+            If cboStockItemName.ItemDataLong <> 0 Then DisplayOptions.StockItemID = cboStockItemName.ItemDataLong
+            DisplayOptions.OnlyInwardEntries = Not chkShowGoodOutwards.Checked
+            DisplayOptions.OnlyOutwardEntries = Not chkShowGoodInwards.Checked
         Catch
 
         End Try

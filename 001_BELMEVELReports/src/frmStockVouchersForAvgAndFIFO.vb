@@ -125,15 +125,18 @@ Partial Public Class frmStockVouchers : Inherits BaseReports : Implements IRepor
         Const iHeaderRows As Integer = 2
         ' ECOL members are constants, so the ByRef column that PutHeader advances is a temporary
         ' copy and the change is dropped. Each header starts from the column given here, with
-        ' labels in row 1 covering rows 1 and 2.
-        PutHeader("In", iHeaderRows - 1, ECOL.InwardQuantity)
-        PutHeader("Out", iHeaderRows - 1, ECOL.OutwardQuantity)
+        ' labels in row 0 covering rows 0 and 1.
+        Grd(0, ECOL.mDate).Text = "Date"
+        Grd(0, ECOL.Particulars).Text = "Particulars"
+        Grd(0, ECOL.Vch_Details).Text = "Vch Type / No."
+        PutHeader("In", 0, ECOL.InwardQuantity)
+        PutHeader("Out", 0, ECOL.OutwardQuantity)
         Dim bShowConsumption As Boolean
         bShowConsumption = False
         If DisplayOptions.ShowConsumption AndAlso DisplayOptions.ShowConsumed Then
-            PutHeader("Consumed", iHeaderRows - 1, ECOL.ClosingQuantity, bShowConsumption)
+            PutHeader("Consumed", 0, ECOL.ClosingQuantity, bShowConsumption)
         End If
-        PutHeader("Closing", iHeaderRows - 1, ECOL.ClosingQuantity)
+        PutHeader("Closing", 0, ECOL.ClosingQuantity)
 
     End Sub
 
@@ -262,9 +265,7 @@ Partial Public Class frmStockVouchers : Inherits BaseReports : Implements IRepor
 
         ' Set the row heights
         Grd.Grid.Model.RowHeights.ResetBySpan(0, Grd.Grid.RowCount)
-        ' Dropping to one fixed row after the headers are written makes FillData start its data at
-        ' row 1.
-        Grd.Row.FixedHeaderCount = iStartRow
+        ' The headers take rows 0 and 1, so FillData starts its data after them.
 
         If Not DisplayOptions.ShowDetailed Then Grd.Row.Hide()
 
@@ -322,6 +323,10 @@ Partial Public Class frmStockVouchers : Inherits BaseReports : Implements IRepor
                 Case lowerData.isVchOrSub
                     Dim objVoucher As Inventory.VoucherData
                     objVoucher = CType(CType(lowerData, Collection.StockVouchers.VoucherRow).PostingRef, Inventory.VoucherData)
+                    If objVoucher.PostingID <> 0 Then Grd(iRow, ECOL.mDate).Text = objVoucher.VoucherDate.ToString("d-MMM-yyyy")
+                    Grd(iRow, ECOL.Particulars).Text = objVoucher.Particulars
+                    Grd(iRow, ECOL.Vch_Details).Text = Trim(objVoucher.VoucherType & " " & objVoucher.VoucherNo)
+                    Grd(iRow, ECOL.Vch_No).Tag = objVoucher.PostingID
                     ' Inward takes precedence, and an outward entry is shown only when its outward
                     ' quantity is not zero. Closing figures are written for every voucher row
                     ' either way.
@@ -330,11 +335,11 @@ Partial Public Class frmStockVouchers : Inherits BaseReports : Implements IRepor
                         lCol = CInt(ECOL.InwardQuantity)
                         MIRIREL.Format.Voucher.FormattedQty(Grd, iRow, lCol, lowerData.Qty.In)
                         InTotalQty = InTotalQty + lowerData.Qty.In
-                        MIRIREL.Format.Voucher.FormattedRate(Grd, iRow, lCol, lowerData.Rate.In)
+                        MIRIREL.Format.Voucher.FormattedRate(Grd, iRow, lCol + 1, lowerData.Rate.In)
                         ' Rates are summed as they come. The grand total row does not use this
                         ' sum; it derives its rate from value and quantity.
                         InTotalRate = InTotalRate + lowerData.Rate.In
-                        MIRIREL.Format.Voucher.FormattedVal(Grd, iRow, lCol, lowerData.Value.In)
+                        MIRIREL.Format.Voucher.FormattedVal(Grd, iRow, lCol + 2, lowerData.Value.In)
                         InTotalValue = InTotalValue + lowerData.Value.In
                     ElseIf (lowerData.IsGoodsOut And lowerData.Qty.Out <> 0) Then
                         ' Continue the drill down here
@@ -342,19 +347,19 @@ Partial Public Class frmStockVouchers : Inherits BaseReports : Implements IRepor
                         MIRIREL.Format.Voucher.FormattedQty(Grd, iRow, lCol, lowerData.Qty.Out)
                         OutTotalQty = OutTotalQty + lowerData.Qty.Out
 
-                        MIRIREL.Format.Voucher.FormattedRate(Grd, iRow, lCol, lowerData.Rate.Out)
+                        MIRIREL.Format.Voucher.FormattedRate(Grd, iRow, lCol + 1, lowerData.Rate.Out)
                         OutTotalRate = OutTotalRate + lowerData.Rate.Out
-                        MIRIREL.Format.Voucher.FormattedVal(Grd, iRow, lCol, lowerData.Value.Out)
+                        MIRIREL.Format.Voucher.FormattedVal(Grd, iRow, lCol + 2, lowerData.Value.Out)
                         OutTotalValue = OutTotalValue + lowerData.Value.Out
                     End If
                     ' Voucher Closing amount
                     lCol = ECOL.ClosingQuantity
                     MIRIREL.Format.Voucher.FormattedQty(Grd, iRow, lCol, lowerData.Qty.Closing)
-                    TotalClosingQty = TotalClosingQty + lowerData.Qty.Closing
-                    MIRIREL.Format.Voucher.FormattedRate(Grd, iRow, lCol, lowerData.Rate.Closing)
-                    TotalClosingRate = TotalClosingRate + lowerData.Rate.Closing
-                    MIRIREL.Format.Voucher.FormattedVal(Grd, iRow, lCol, lowerData.Value.Closing)
-                    TotalClosingValue = TotalClosingValue + lowerData.Value.Closing
+                    TotalClosingQty = lowerData.Qty.Closing
+                    MIRIREL.Format.Voucher.FormattedRate(Grd, iRow, lCol + 1, lowerData.Rate.Closing)
+                    TotalClosingRate = lowerData.Rate.Closing
+                    MIRIREL.Format.Voucher.FormattedVal(Grd, iRow, lCol + 2, lowerData.Value.Closing)
+                    TotalClosingValue = lowerData.Value.Closing
                     ' The running totals are copied to data.qty on every voucher row, so after the
                     ' loop data.qty holds the final sums that FillGrandTotal reads. With no
                     ' voucher rows, data.qty keeps whatever it held before.
@@ -521,7 +526,7 @@ Partial Public Class frmStockVouchers : Inherits BaseReports : Implements IRepor
     ''' An empty fileName means default options. The wait cursor set here is restored at the end of
     ''' the Object overload.
     ''' </summary>
-    Public Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
+    Public Overrides Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
 
         Dim tmpDisplayOptions As ParamStockVoucher
 
@@ -534,7 +539,7 @@ Partial Public Class frmStockVouchers : Inherits BaseReports : Implements IRepor
             DeserializeObject(tmpDisplayOptions, fileName)
         Else
             ' Take the options from the form itself'
-            tmpDisplayOptions = New ParamStockVoucher
+            tmpDisplayOptions = New ParamStockVoucher With {.ShowDetailed = True, .ShowQty = True, .ShowRate = True, .ShowValue = True, .Inwards = True, .Outwards = True, .Closing = True}
         End If
         ' tmpDisplayOptions is a ParamStockVoucher, not a String, so this calls the Object
         ' overload.
@@ -546,11 +551,13 @@ Partial Public Class frmStockVouchers : Inherits BaseReports : Implements IRepor
     ''' CType throws InvalidCastException when Options is not a ParamStockVoucher. Customize must
     ''' run before FillData, which starts at the fixed header count that Customize leaves.
     ''' </summary>
-    Public Sub SetParam(ByVal Options As Object) Implements IReportForm.SetParam
+    Public Overrides Sub SetParam(ByVal Options As Object) Implements IReportForm.SetParam
 
         ' the 'Options' parameter of the SetParam would be 
         ' a ParamOptions Object. 
         Me.DisplayOptions = CType(Options, ParamStockVoucher)
+        Me.data = CType(New StockVouchersData With {.Options = DisplayOptions}.GetData(), Collection.StockVouchers.MainRow)
+        Me.Text = "Stock Vouchers: " & data.StockItemName
 
         ' Customize the grid
         Me.Customize()
@@ -588,7 +595,7 @@ Partial Public Class frmStockVouchers : Inherits BaseReports : Implements IRepor
     Private Sub IReportForm_ShowCustomize(ByVal eTab As eTabIndex, _
       Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) _
       Implements ICustomizable.ShowCustomize
-
+        MyBase.ShowCustomize_Base(eTab, iUserTabIndex, DisplayOptions, selectControl)
     End Sub
 
 

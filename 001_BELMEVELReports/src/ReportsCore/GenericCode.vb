@@ -204,8 +204,9 @@ Namespace ReportsCore
 
         End Sub
 
+        ''' <summary>Lists the stock items (value ID, text Name) by name.</summary>
         Public Sub FillStockItemCombo(ByRef ctl As BELMEVEL.UI.Controls.AutoCompleteCombo)
-
+            ctl.PopulateFromDataTable(New DBMisc().GetDataTableSQL("SELECT ID, Name FROM tblStockItem ORDER BY Name"), "ID", "Name")
         End Sub
 
         Public Sub FillBatchCombo(ByRef ctl As BELMEVEL.UI.Controls.AutoCompleteCombo, ByVal stockItemID As Integer)
@@ -259,12 +260,62 @@ Namespace ReportsCore
 
         End Function
 
+        ''' <summary>The closing stock at endDate of the stock item named filter (every item when empty).</summary>
         Public Function GetClosingStock(ByVal method As BELMEVEL.StockValuation.eValuationMethod, ByVal endDate As Date, ByVal filter As String) As BELMEVEL.Reports.Collection.StockDetails
-
+            Return GetClosingStock(method, Date.MinValue, endDate, filter)
         End Function
 
+        ''' <summary>The closing stock at endDate of the stock item named filter (every item when empty): quantity, value and the average rate it is valued at.</summary>
         Public Function GetClosingStock(ByVal method As BELMEVEL.StockValuation.eValuationMethod, ByVal startDate As Date, ByVal endDate As Date, ByVal filter As String) As BELMEVEL.Reports.Collection.StockDetails
+            Dim rows As DataRow() = GetStockBalances(startDate, endDate).Select().Where(Function(r) filter = "" OrElse String.Equals(CStr(r("Name")), filter, StringComparison.OrdinalIgnoreCase)).ToArray()
+            Dim qty As Decimal = rows.Sum(Function(r) CDec(r("ClosingQty")))
+            Dim value As Decimal = rows.Sum(Function(r) CDec(r("ClosingValue")))
+            Return New BELMEVEL.Reports.Collection.StockDetails(qty, value, If(qty = 0, 0D, value / qty))
+        End Function
 
+        ''' <summary>
+        ''' Each stock item's movement over startDate to endDate from its opening balance and the stock
+        ''' lines of live vouchers (StockVoucherLines): one row per item (ID, Name) with its opening
+        ''' (before startDate), inward, outward and closing quantity and value, Rate the weighted
+        ''' average cost (opening and every inward up to endDate) outward and closing stock are valued
+        ''' at, and SalesValue what the outward lines were billed at. A MinValue date is open.
+        ''' </summary>
+        Friend Function GetStockBalances(ByVal startDate As Date, ByVal endDate As Date) As DataTable
+            If startDate = Date.MinValue Then startDate = New Date(1900, 1, 1)
+            If endDate = Date.MinValue Then endDate = Date.MaxValue.Date
+            Dim dt As DataTable = New DBMisc().GetDataTableSQL(
+                "SELECT s.ID, s.Name, ISNULL(s.Openingbalance, 0) AS OpQty, ISNULL(s.Openingvalue, 0) AS OpValue, " &
+                "SUM(CASE WHEN l.VoucherDate < @p0 AND l.Direction = 1 THEN l.Quantity ELSE 0 END) AS InBefore, " &
+                "SUM(CASE WHEN l.VoucherDate < @p0 AND l.Direction = -1 THEN l.Quantity ELSE 0 END) AS OutBefore, " &
+                "SUM(CASE WHEN l.VoucherDate < @p0 AND l.Direction = 1 THEN l.Amount ELSE 0 END) AS InValueBefore, " &
+                "SUM(CASE WHEN l.VoucherDate >= @p0 AND l.Direction = 1 THEN l.Quantity ELSE 0 END) AS InQty, " &
+                "SUM(CASE WHEN l.VoucherDate >= @p0 AND l.Direction = 1 THEN l.Amount ELSE 0 END) AS InValue, " &
+                "SUM(CASE WHEN l.VoucherDate >= @p0 AND l.Direction = -1 THEN l.Quantity ELSE 0 END) AS OutQty, " &
+                "SUM(CASE WHEN l.VoucherDate >= @p0 AND l.Direction = -1 THEN l.Amount ELSE 0 END) AS SalesValue " &
+                "FROM tblStockItem s LEFT JOIN StockVoucherLines l ON l.StockItemsID = s.ID AND l.VoucherDate <= @p1 " &
+                "GROUP BY s.ID, s.Name, s.Openingbalance, s.Openingvalue ORDER BY s.Name", startDate, endDate)
+            For Each c As String In {"Rate", "OpeningQty", "OpeningValue", "InQuantity", "InAmount", "OutQuantity", "OutValue", "Sales", "ClosingQty", "ClosingValue"}
+                dt.Columns.Add(c, GetType(Decimal))
+            Next
+            For Each r As DataRow In dt.Rows
+                Dim row As DataRow = r
+                Dim n As Func(Of String, Decimal) = Function(c) If(IsDBNull(row(c)), 0D, CDec(row(c)))
+                Dim costQty As Decimal = n("OpQty") + n("InBefore") + n("InQty")
+                Dim rate As Decimal = If(costQty = 0, 0D, Math.Round((n("OpValue") + n("InValueBefore") + n("InValue")) / costQty, 4))
+                Dim opening As Decimal = n("OpQty") + n("InBefore") - n("OutBefore")
+                Dim closing As Decimal = opening + n("InQty") - n("OutQty")
+                r("Rate") = rate
+                r("OpeningQty") = opening
+                r("OpeningValue") = If(n("OutBefore") = 0, n("OpValue") + n("InValueBefore"), Math.Round(opening * rate, 2))
+                r("InQuantity") = n("InQty")
+                r("InAmount") = n("InValue")
+                r("OutQuantity") = n("OutQty")
+                r("OutValue") = Math.Round(n("OutQty") * rate, 2)
+                r("Sales") = n("SalesValue")
+                r("ClosingQty") = closing
+                r("ClosingValue") = If(n("OutQty") = 0 AndAlso n("OutBefore") = 0, n("OpValue") + n("InValueBefore") + n("InValue"), Math.Round(closing * rate, 2))
+            Next
+            Return dt
         End Function
 
         ''' <summary>

@@ -1489,3 +1489,20 @@ GO
 CREATE PROCEDURE usp_RCP_GroupList_Get @ExcludeLedger bit, @bShowNotAvailableGroup bit AS
 SELECT GroupID, Name FROM [Group] ORDER BY Name
 GO
+-- w17 (001 reports R24-R46): the stock lines of live vouchers as the inventory, order and statutory
+-- reports read them: each item line (InventoryAllocation) with its voucher, voucher type and kind
+-- (VoucherType.TypeOfVoucher), stock item, godown (its first batch line), and Direction: 1 goods in
+-- (its ledger line is a debit: purchase, credit note, receipt note, rejections in), -1 goods out
+-- (a credit: sales, debit note, delivery note, rejections out), 0 for kinds that move no stock
+-- (orders, quotations, indents, plans, memos); OrderNo is the order an invoice names (InvoiceOrderList).
+CREATE VIEW StockVoucherLines AS
+SELECT i.InventoryAllocationID AS LineID, v.VouchersID, v.VoucherNumber, v.VoucherDate, v.VoucherTypesID, t.Name AS VoucherTypeName,
+ t.TypeOfVoucher AS Kind, v.PartyLedgerID, v.PartyName, v.Narration, i.LedgerID, i.StockItemsID, s.Name AS ItemName, i.Quantity, i.Rate, i.Amount,
+ CASE WHEN t.TypeOfVoucher IN (5, 7, 8, 12, 13, 14, 21, 22) THEN 0
+  WHEN (SELECT MAX(CAST(a.DeemedPositive AS int)) FROM AccountingAllocations a WHERE a.VouchersID = v.VouchersID AND a.LedgerID = i.LedgerID) = 1 THEN 1 ELSE -1 END AS Direction,
+ (SELECT MIN(b.GodownName) FROM BatchAllocations b WHERE b.VouchersID = v.VouchersID AND b.LedgerID = i.LedgerID AND b.InventoryID = i.ID) AS GodownName,
+ (SELECT MIN(o.PurchaseOrderNo) FROM InvoiceOrderList o WHERE o.VouchersID = v.VouchersID) AS OrderNo
+FROM InventoryAllocation i INNER JOIN Vouchers v ON v.VouchersID = i.VouchersID
+LEFT JOIN VoucherType t ON t.VoucherType_Id = v.VoucherTypesID LEFT JOIN tblStockItem s ON s.ID = i.StockItemsID
+WHERE v.IsCancelled = 0 AND v.IsOptional = 0
+GO

@@ -1,0 +1,141 @@
+Imports BELMEVEL
+Imports BELMEVEL.Reports
+Imports DRADEREL
+
+''' <summary>
+''' Reports R24-R46 opened as the reports gallery (Alt+R) opens them, over a company of their own
+''' (StockCo): stock items with opening balances and vouchers with item lines saved through 007's
+''' voucher classes. The figures below are worked by hand:
+''' Widget A: opening 20 @ 40 (800), bought 10 @ 50 (500), sold 4 @ 80; average cost 1300 / 30.
+''' Gadget B: opening 10 @ 90 (900), bought 5 @ 100 (500), sold 2 @ 200; average cost 1400 / 15.
+''' Orders: sales order 10 Widget A @ 80, purchase order 6 Gadget B @ 100.
+''' </summary>
+<Collection("Company")>
+Public Class ReportsR24Tests
+    Private Shared ReadOnly Setup As New Lazy(Of Boolean)(AddressOf CreateCompany)
+    Private Shared db As CompanyDatabaseFixture
+    Private Shared ReadOnly Ids As New Dictionary(Of String, Integer)
+
+    Public Sub New(ByVal fixture As CompanyDatabaseFixture)
+        db = fixture
+        Assert.True(Setup.Value)
+    End Sub
+
+    Private Shared Function CreateCompany() As Boolean
+        db.CreateCompanyDatabase("StockCo")
+        For Each l As String() In {({"Cash", "210"}), ({"Customer Alpha", "200"}), ({"Supplier Beta", "160"}), ({"Sales", "230"}), ({"Purchases", "240"})}
+            db.ExecuteWith("StockCo", "INSERT INTO LEDGER (Name, ParentID) VALUES (@p0, @p1)", l(0), CInt(l(1)))
+        Next
+        db.ExecuteWith("StockCo", "INSERT INTO tblStockItem (Name, Openingbalance, Openingrate, Openingvalue) VALUES (@p0, 20, 40, 800), (@p1, 10, 90, 900)", "Widget A", "Gadget B")
+        For Each r As DataRow In db.Query("StockCo", "SELECT ID, Name FROM LEDGER UNION ALL SELECT ID, Name FROM tblStockItem").Rows
+            Ids(r("Name").ToString()) = CInt(r("ID"))
+        Next
+        WithCompany(Sub()
+                        Save(New PurchaseVoucher, 6, "P-1", New Date(2026, 12, 5), "Supplier Beta", "Purchases", True, "Widget A", 10D, 50D, "Gadget B", 5D, 100D)
+                        Save(New SalesVoucher, 5, "S-1", New Date(2026, 12, 10), "Customer Alpha", "Sales", False, "Widget A", 4D, 80D, "Gadget B", 2D, 200D)
+                        Save(New SalesVoucher, 21, "SO-1", New Date(2026, 12, 8), "Customer Alpha", "Sales", False, "Widget A", 10D, 80D)
+                        Save(New PurchaseVoucher, 14, "PO-1", New Date(2026, 12, 3), "Supplier Beta", "Purchases", True, "Gadget B", 6D, 100D)
+                    End Sub)
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Saves a voucher of type typeId: the party's line against the stock ledger's line (a debit when
+    ''' inward), which holds the item lines: item name, quantity, rate.
+    ''' </summary>
+    Private Shared Sub Save(ByVal v As GeneralVoucher, ByVal typeId As Integer, ByVal number As String, ByVal dated As Date, ByVal party As String, ByVal ledger As String, ByVal inward As Boolean, ByVal ParamArray items() As Object)
+        v.VoucherTypeID = typeId
+        v.VoucherNumber = number
+        v.VoucherDate = dated
+        v.PartyName = party
+        Dim stock As New AccountingAllocation With {.LedgerID = Ids(ledger), .IsDeemedPositive = inward}
+        For i As Integer = 0 To items.Length - 1 Step 3
+            Dim amount As Decimal = CDec(items(i + 1)) * CDec(items(i + 2))
+            Dim line As New InventoryAllocation With {.StockItemID = Ids(CStr(items(i))), .Quantity = CDec(items(i + 1)), .Rate = CDec(items(i + 2)), .Amount = amount}
+            line.List_BatchAllocations.Add(New BatchAllocation With {.GodownName = "Main Location", .Quantity = line.Quantity})
+            stock.List_InventoryAllocations.Add(line)
+            stock.Amount += amount
+        Next
+        v.LIST_ACCOUNTINGALLOCATIONS.Add(New AccountingAllocation With {.LedgerID = Ids(party), .Amount = stock.Amount, .IsDeemedPositive = Not inward})
+        v.LIST_ACCOUNTINGALLOCATIONS.Add(stock)
+        v.Save()
+    End Sub
+
+    ''' <summary>Runs act with StockCo open; HomeCo is the company again after.</summary>
+    Private Shared Sub WithCompany(ByVal act As Action)
+        Dim companies As New BELMEVEL.CompanyCollection
+        companies.OpenCompany("StockCo", True)
+        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
+        Try
+            act()
+        Finally
+            Singleton.BELMEVELInstance = Nothing
+            companies.Dispose()
+            gCompany.Database = "HomeCo"
+        End Try
+    End Sub
+
+    ''' <summary>Opens StockCo with the main window and runs check on it.</summary>
+    Private Shared Sub WithMain(ByVal check As Action(Of BELMEVEL.UI.MDIMain))
+        WithCompany(Sub()
+                        Dim main As BELMEVEL.UI.MDIMain = BELMEVEL.UI.MDIMain.DefInstance
+                        Try
+                            main.Show()
+                            check(main)
+                        Finally
+                            main.Hide()
+                            main.Dispose()
+                        End Try
+                    End Sub)
+    End Sub
+
+    ''' <summary>Opens report name as the reports gallery does (its saved options).</summary>
+    Private Shared Function Open(ByVal name As String) As Form
+        Return CType(New ReportsFactory().ShowReport(name, Nothing), Form)
+    End Function
+
+    ''' <summary>Presses F12 on the main window and answers the options dialog that opens with answer.</summary>
+    Private Shared Sub Customize(ByVal main As Form, ByVal answer As Action(Of Form))
+        Dim seen As Boolean
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim dlg As Form = Application.OpenForms.OfType(Of BaseDlgReportCustomize)().FirstOrDefault(Function(x) x.Modal)
+                               If dlg Is Nothing Then Return
+                               t.Stop()
+                               seen = True
+                               answer(dlg)
+                               CType(Field(dlg, "btnOK"), Button).PerformClick()
+                           End Sub
+        t.Start()
+        Press(main, Keys.F12)
+        t.Dispose()
+        Assert.True(seen, "no options dialog")
+    End Sub
+
+    ''' <summary>Sets the options dialog's period (its date tab).</summary>
+    Private Shared Sub Period(ByVal dlg As Form, ByVal from As Date, ByVal upTo As Date)
+        CType(Field(dlg, "dtpFrom"), DateTimePicker).Value = from
+        CType(Field(dlg, "dtpTo"), DateTimePicker).Value = upTo
+    End Sub
+
+    ''' <summary>The texts of grid's cells in columns cols of each row, those not empty joined by blanks (rows left empty left out).</summary>
+    Private Shared Function Rows(ByVal grid As Syncfusion.Windows.Forms.Grid.GridControl, ByVal ParamArray cols() As Integer) As String()
+        Return Enumerable.Range(1, grid.RowCount).Select(Function(r) String.Join(" ", cols.Select(Function(c) grid(r, c).Text).Where(Function(t) t <> ""))).Where(Function(s) s <> "").ToArray()
+    End Function
+
+    <Fact>
+    Public Sub R29StockVouchersRunTheItemsClosingAndF12PicksTheItem()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("StockVouchers")
+                     Dim grd As Syncfusion.Windows.Forms.Grid.GridControl = CType(Field(report, "Grd"), Syncfusion.Windows.Forms.Grid.GridControl)
+                     Assert.Equal("Stock Vouchers: Gadget B", report.Text)
+                     Assert.Equal({"Opening Balance 10.00", "Supplier Beta 5.00 15.00", "Customer Alpha 2.00 13.00"}, Rows(grd, 2, 6, 9, 12).Skip(1))
+                     Customize(main, Sub(dlg)
+                                         Period(dlg, New Date(2026, 12, 1), New Date(2026, 12, 31))
+                                         CType(Field(dlg, "cboStockItemName"), BELMEVEL.UI.Controls.AutoCompleteCombo).ItemDataLong = Ids("Widget A")
+                                     End Sub)
+                     grd = CType(Field(report, "Grd"), Syncfusion.Windows.Forms.Grid.GridControl)
+                     Assert.Equal({"Opening Balance 20.00 800.00", "Supplier Beta 10.00 30.00 1,300.00", "Customer Alpha 4.00 26.00 1,126.67"}, Rows(grd, 2, 6, 9, 12, 14).Skip(1))
+                 End Sub)
+    End Sub
+End Class
