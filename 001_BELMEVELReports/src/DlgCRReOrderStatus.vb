@@ -35,10 +35,13 @@ Public Class DlgCRReOrderStatus
                 End With
 
         End Select
+        chkReorderOnly.Checked = DisplayOptions.IsReOrderOnly
 
     End Sub
 
+    ''' <summary>Only the items short of their re-order level when ticked.</summary>
     Sub UpdateReportParameters() Implements IReportCustomizeDialog.UpdateReportParameters
+        DisplayOptions.IsReOrderOnly = chkReorderOnly.Checked
     End Sub
 
     ''' <summary>

@@ -69,7 +69,32 @@ Public Class frmReOrderStatus
         With Me.grd
             .BorderStyle = BorderStyle.FixedSingle
             .CoveredRanges.Clear()
-
+            .ColCount = ECOL.COL7
+            .RowCount = 0
+            .ColWidths(ECOL.ReOrderOnly) = 0
+            .ColWidths(ECOL.COL1) = 180
+            Dim headings As String() = {"Stock Item", "Closing Stock", "Purchase Orders Pending", "Sales Orders Due", "Nett Available", "Re-order Level", "Short By"}
+            For i As Integer = 0 To headings.Length - 1
+                .Alpha(0, ECOL.COL1 + i) = headings(i)
+            Next
+            ' Closing stock and the orders still pending per item; the re-order level is none, as no
+            ' screen saves one (frmReorderLevel keeps nothing), so nothing falls short of it.
+            Dim orders As DataTable = ReportsCore.modDeclare.GetOrderLines(Date.MinValue)
+            For Each item As DataRow In ReportsCore.modDeclare.GetStockBalances(Date.MinValue, Date.MinValue).Rows
+                Dim id As Integer = CInt(item("ID"))
+                Dim purchase As Decimal = orders.Select().Where(Function(o) CInt(o("StockItemsID")) = id AndAlso CInt(o("Kind")) = 12).Sum(Function(o) CDec(o("Pending")))
+                Dim sales As Decimal = orders.Select().Where(Function(o) CInt(o("StockItemsID")) = id AndAlso CInt(o("Kind")) = 21).Sum(Function(o) CDec(o("Pending")))
+                Dim nett As Decimal = CDec(item("ClosingQty")) + purchase - sales
+                Dim reorderLevel As Decimal = 0D
+                If DisplayOptions.IsReOrderOnly AndAlso nett >= reorderLevel Then Continue For
+                .RowCount += 1
+                .Integer(.RowCount, ECOL.ReOrderOnly) = id
+                .Alpha(.RowCount, ECOL.COL1) = item("Name").ToString()
+                Dim figures As Decimal() = {CDec(item("ClosingQty")), purchase, sales, nett, reorderLevel, Math.Max(0D, reorderLevel - nett)}
+                For i As Integer = 0 To figures.Length - 1
+                    .Float(.RowCount, ECOL.COL2 + i) = figures(i)
+                Next
+            Next
         End With
 
     End Sub
@@ -132,14 +157,14 @@ Public Class frmReOrderStatus
     End Sub
 
     Private Sub ShowCustomize(ByVal eTab As NORSAVANIntfce.eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements NORSAVANIntfce.IReportForm.ShowCustomize
-        Me.Customize()
+        MyBase.ShowCustomize_Base(eTab, iUserTabIndex, DisplayOptions, selectControl)
     End Sub
 
     Public Function GetWindowID() As String Implements BELMEVEL.IWindowID.GetWindowID
         Return CStr(eBELMEVELWindowIDs.en_frmReOrderStatus)
     End Function
 
-    Public Shadows Sub SetParam(Optional ByVal fileName As String = "") Implements NORSAVANIntfce.IReportForm.SetParam
+    Public Overrides Sub SetParam(Optional ByVal fileName As String = "") Implements NORSAVANIntfce.IReportForm.SetParam
 
         Try
             Cursor = Cursors.WaitCursor
@@ -161,7 +186,7 @@ Public Class frmReOrderStatus
 
     End Sub
 
-    Public Shadows Sub SetParam(ByVal Options As Object) Implements NORSAVANIntfce.IReportForm.SetParam
+    Public Overrides Sub SetParam(ByVal Options As Object) Implements NORSAVANIntfce.IReportForm.SetParam
 
         Try
             Cursor = Cursors.WaitCursor

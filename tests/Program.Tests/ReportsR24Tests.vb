@@ -138,4 +138,15 @@ Public Class ReportsR24Tests
                      Assert.Equal({"Opening Balance 20.00 800.00", "Supplier Beta 10.00 30.00 1,300.00", "Customer Alpha 4.00 26.00 1,126.67"}, Rows(grd, 2, 6, 9, 12, 14).Skip(1))
                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub R31ReOrderStatusNetsClosingStockWithPendingOrders()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("ReOrderStatus")
+                     Dim grd As Syncfusion.Windows.Forms.Grid.GridControl = CType(Field(report, "grd"), Syncfusion.Windows.Forms.Grid.GridControl)
+                     Assert.Equal({"Gadget B 13 6 0 19", "Widget A 26 0 10 16"}, Rows(grd, 2, 3, 4, 5, 6))
+                     Customize(main, Sub(dlg) CType(Field(dlg, "chkReorderOnly"), CheckBox).Checked = True)
+                     Assert.Empty(Rows(CType(Field(report, "grd"), Syncfusion.Windows.Forms.Grid.GridControl), 2))
+                 End Sub)
+    End Sub
 End Class

@@ -319,6 +319,22 @@ Namespace ReportsCore
         End Function
 
         ''' <summary>
+        ''' The lines of the sales orders (kind 21) and purchase orders (kind 12) dated up to endDate,
+        ''' each with what the invoices naming its order (StockVoucherLines.OrderNo) brought in or sent
+        ''' out of its stock item (Done) and what is still Pending: VouchersID, VoucherNumber,
+        ''' VoucherDate, Kind, PartyName, StockItemsID, ItemName, Quantity, Rate, Amount, Done, Pending.
+        ''' </summary>
+        Friend Function GetOrderLines(ByVal endDate As Date) As DataTable
+            If endDate = Date.MinValue Then endDate = Date.MaxValue.Date
+            Dim dt As DataTable = New DBMisc().GetDataTableSQL(
+                "SELECT o.VouchersID, o.VoucherNumber, o.VoucherDate, o.Kind, o.PartyName, o.StockItemsID, o.ItemName, o.Quantity, o.Rate, o.Amount, " &
+                "ISNULL((SELECT SUM(l.Quantity) FROM StockVoucherLines l WHERE l.OrderNo = o.VoucherNumber AND l.StockItemsID = o.StockItemsID AND l.Direction <> 0 AND l.VoucherDate <= @p0), 0) AS Done " &
+                "FROM StockVoucherLines o WHERE o.Kind IN (12, 21) AND o.VoucherDate <= @p0 ORDER BY o.VoucherDate, o.VouchersID", endDate)
+            dt.Columns.Add("Pending", GetType(Decimal), "IIF(Quantity > Done, Quantity - Done, 0)")
+            Return dt
+        End Function
+
+        ''' <summary>
         ''' The argument order here is date then method, the reverse of the other GetClosingStock
         ''' overloads. This overload also returns a Decimal instead of StockDetails.
         ''' </summary>
