@@ -21,6 +21,7 @@ Partial Class frmSalesPurchaseBillsPending
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Me.pnlGridContainer = New System.Windows.Forms.Panel
+        Me.grd = New Global.GridExtensions.MyGridControl
         Me.grdGT = New Global.GridExtensions.MyGridControl
         CType(Me.grdGT, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -29,10 +30,17 @@ Partial Class frmSalesPurchaseBillsPending
         '
         Me.pnlGridContainer.Dock = System.Windows.Forms.DockStyle.Fill
         Me.pnlGridContainer.Name = "pnlGridContainer"
+        Me.pnlGridContainer.Controls.Add(Me.grd)
+        '
+        'grd
+        '
+        Me.grd.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.grd.Name = "grd"
         '
         'grdGT
         '
-        Me.grdGT.Location = New System.Drawing.Point(48, 216)
+        Me.grdGT.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.grdGT.Height = 24
         Me.grdGT.Name = "grdGT"
         '
         'frmSalesPurchaseBillsPending

@@ -73,9 +73,10 @@ Public Class frmSalesPurchaseBillsPending
             Dim oStyle As GridExtensions.Formatting
             oStyle = New GridExtensions.Formatting
 
-            ' data and DisplayOptions must both be set before this point, or a
-            ' NullReferenceException is thrown. FillRows is called twice over the same rows, first
-            ' with the flag True and then False.
+            ' DisplayOptions must be set before this point. FillRows is called twice over the same
+            ' rows: first those still pending, then (flag False) those billed in full.
+            Me.data = GetVoucherData()
+            grd.RowCount = 0
             Me.FillRows(Me.data.VoucherRows, True, DisplayOptions.ReportHeader())
             Me.FillRows(data.VoucherRows, False, DisplayOptions.ReportHeader())
 
@@ -120,21 +121,34 @@ Public Class frmSalesPurchaseBillsPending
         Dim lFirstRowInAlt As Integer = 1
 
         With grd
-            ' Each call adds rows.Count up front, then one more row per voucher row, so N rows add
-            ' 2N. For example, RowCount 1 with 3 rows ends at 7.
-            .RowCount = .RowCount + rows.Count
-
+            .ColCount = ECOL.TotValue
+            For lColIndex = ECOL.COL1 To ECOL.TempGdwn
+                .ColWidths(lColIndex) = 0
+            Next
+            .ColWidths(ECOL.ItemName) = 160
+            Dim headings As String() = {"Date", "Note No.", "Stock Item", "Party", "Quantity", "", "Rate", "Original Qty", "Pending Qty", "Rate", "Value"}
+            For lColIndex = 0 To headings.Length - 1
+                .Alpha(0, ECOL.TrackingDate + lColIndex) = headings(lColIndex)
+            Next
+            ' One row per note line: those still pending first (flag True), then those billed in full
+            ' when the options ask for them too (ShowDetailed).
             For Each row In rows
-                bProcessRows = True
-
-                sAtrate = ""
-                sPrevSymb = ""
+                bProcessRows = If(DisplyOptionsFlag, row.PendingQty <> 0, row.PendingQty = 0 AndAlso DisplayOptions.ShowDetailed)
+                If Not bProcessRows Then Continue For
                 .RowCount = .RowCount + 1
                 ' lRowIndex always points at the row just added.
                 lRowIndex = .RowCount
-
+                .Date(lRowIndex, ECOL.TrackingDate) = row.VoucherDate
+                .Alpha(lRowIndex, ECOL.TrackingNo) = row.TrackingNo
+                .Alpha(lRowIndex, ECOL.ItemName) = row.ItemName
+                .Alpha(lRowIndex, ECOL.BatchName) = row.LedgerName
+                .Float(lRowIndex, ECOL.InitialQty) = row.InitialQuantity
+                .Float(lRowIndex, ECOL.PendingQty) = row.PendingQty
+                .Float(lRowIndex, ECOL.Rate) = row.Rate
+                .Float(lRowIndex, ECOL.TotValue) = row.Amount
             Next
         End With
+        If Not DisplyOptionsFlag Then PutGrandTotal(data)
     End Sub
     Public Sub FillDetailRows(ByRef ldataRow As Integer, ByRef Detailrows As Collection.SalePending.DetailRowCollection)
         Dim lColIndex As Integer
@@ -152,11 +166,39 @@ Public Class frmSalesPurchaseBillsPending
         ' The grand total takes one extra row at the end of grd.
         grd.RowCount = grd.RowCount + 1
         With grd
-
+            .Alpha(.RowCount, ECOL.ItemName) = "Grand Total"
+            .Float(.RowCount, ECOL.PendingQty) = data.TotalQty
+            .Float(.RowCount, ECOL.TotValue) = data.TotalValue
         End With
 
 
     End Sub
+
+    ''' <summary>
+    ''' The delivery notes (sales) or receipt notes (purchase) of the options' kind with what of each
+    ''' line the sales or purchase invoices naming the note (InvoiceDelNotes) have billed: the
+    ''' pending quantity valued at the note's rate, totalled.
+    ''' </summary>
+    Private Function GetVoucherData() As Collection.SalePending.VoucherData
+        Dim result As New Collection.SalePending.VoucherData
+        Dim dt As DataTable = New DBMisc().GetDataTableSQL(
+            "SELECT n.VoucherNumber, n.VoucherDate, n.PartyName, n.StockItemsID, n.ItemName, n.GodownName, n.Quantity, n.Rate, " &
+            "ISNULL((SELECT SUM(b.Quantity) FROM StockVoucherLines b INNER JOIN InvoiceDelNotes d ON d.VouchersID = b.VouchersID " &
+            "WHERE d.ShipDeliveryNote = n.VoucherNumber AND b.StockItemsID = n.StockItemsID AND b.Kind = @p1), 0) AS Billed " &
+            "FROM StockVoucherLines n WHERE n.Kind = @p0 ORDER BY n.VoucherDate, n.VouchersID",
+            If(DisplayOptions.IsSalesPending, 4, 16), If(DisplayOptions.IsSalesPending, 20, 11))
+        For Each r As DataRow In dt.Rows
+            Dim row As New Collection.SalePending.VoucherRow With {.StockItemID = CInt(r("StockItemsID")), .VoucherDate = CDate(r("VoucherDate")),
+                .TrackingNo = r("VoucherNumber").ToString(), .ItemName = r("ItemName").ToString(), .LedgerName = r("PartyName").ToString(),
+                .GodownName = r("GodownName").ToString(), .InitialQuantity = CDec(r("Quantity")), .Rate = CDec(r("Rate"))}
+            row.PendingQty = Math.Max(0D, CDec(r("Quantity")) - CDec(r("Billed")))
+            row.Amount = row.PendingQty * row.Rate
+            result.VoucherRows.Add(row)
+            result.TotalQty += row.PendingQty
+            result.TotalValue += row.Amount
+        Next
+        Return result
+    End Function
 
     Private Sub ExpandPurchaseOrSale(ByVal lRow As Integer)
 

@@ -9,6 +9,7 @@ Imports DRADEREL
 ''' Widget A: opening 20 @ 40 (800), bought 10 @ 50 (500), sold 4 @ 80; average cost 1300 / 30.
 ''' Gadget B: opening 10 @ 90 (900), bought 5 @ 100 (500), sold 2 @ 200; average cost 1400 / 15.
 ''' Orders: sales order 10 Widget A @ 80, purchase order 6 Gadget B @ 100.
+''' January 2027, not billed: delivery note 3 Widget A @ 80, receipt note 2 Gadget B @ 100.
 ''' </summary>
 <Collection("Company")>
 Public Class ReportsR24Tests
@@ -35,6 +36,8 @@ Public Class ReportsR24Tests
                         Save(New SalesVoucher, 5, "S-1", New Date(2026, 12, 10), "Customer Alpha", "Sales", False, "Widget A", 4D, 80D, "Gadget B", 2D, 200D)
                         Save(New SalesVoucher, 21, "SO-1", New Date(2026, 12, 8), "Customer Alpha", "Sales", False, "Widget A", 10D, 80D)
                         Save(New PurchaseVoucher, 14, "PO-1", New Date(2026, 12, 3), "Supplier Beta", "Purchases", True, "Gadget B", 6D, 100D)
+                        Save(New SalesVoucher, 10, "DN-1", New Date(2027, 1, 5), "Customer Alpha", "Sales", False, "Widget A", 3D, 80D)
+                        Save(New PurchaseVoucher, 17, "RN-1", New Date(2027, 1, 6), "Supplier Beta", "Purchases", True, "Gadget B", 2D, 100D)
                     End Sub)
         Return True
     End Function
@@ -129,7 +132,7 @@ Public Class ReportsR24Tests
                      Dim report As Form = Open("StockVouchers")
                      Dim grd As Syncfusion.Windows.Forms.Grid.GridControl = CType(Field(report, "Grd"), Syncfusion.Windows.Forms.Grid.GridControl)
                      Assert.Equal("Stock Vouchers: Gadget B", report.Text)
-                     Assert.Equal({"Opening Balance 10.00", "Supplier Beta 5.00 15.00", "Customer Alpha 2.00 13.00"}, Rows(grd, 2, 6, 9, 12).Skip(1))
+                     Assert.Equal({"Opening Balance 10.00", "Supplier Beta 5.00 15.00", "Customer Alpha 2.00 13.00", "Supplier Beta 2.00 15.00"}, Rows(grd, 2, 6, 9, 12).Skip(1))
                      Customize(main, Sub(dlg)
                                          Period(dlg, New Date(2026, 12, 1), New Date(2026, 12, 31))
                                          CType(Field(dlg, "cboStockItemName"), BELMEVEL.UI.Controls.AutoCompleteCombo).ItemDataLong = Ids("Widget A")
@@ -144,9 +147,20 @@ Public Class ReportsR24Tests
         WithMain(Sub(main)
                      Dim report As Form = Open("ReOrderStatus")
                      Dim grd As Syncfusion.Windows.Forms.Grid.GridControl = CType(Field(report, "grd"), Syncfusion.Windows.Forms.Grid.GridControl)
-                     Assert.Equal({"Gadget B 13 6 0 19", "Widget A 26 0 10 16"}, Rows(grd, 2, 3, 4, 5, 6))
+                     Assert.Equal({"Gadget B 15 6 0 21", "Widget A 23 0 10 13"}, Rows(grd, 2, 3, 4, 5, 6))
                      Customize(main, Sub(dlg) CType(Field(dlg, "chkReorderOnly"), CheckBox).Checked = True)
                      Assert.Empty(Rows(CType(Field(report, "grd"), Syncfusion.Windows.Forms.Grid.GridControl), 2))
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub R33PendingBillsListTheNotesNotYetBilled()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("SalesPurchaseBillsPending")
+                     Dim grd As Syncfusion.Windows.Forms.Grid.GridControl = CType(Field(report, "grd"), Syncfusion.Windows.Forms.Grid.GridControl)
+                     Assert.Equal({"RN-1 Gadget B Supplier Beta 2 2 100 200", "Grand Total 2 200"}, Rows(grd, 7, 8, 9, 13, 14, 15, 16))
+                     CType(report, IReportForm).SetParam(New ParamSalesPurchaseBillsPending With {.IsSalesPending = True})
+                     Assert.Equal({"DN-1 Widget A Customer Alpha 3 3 80 240", "Grand Total 3 240"}, Rows(grd, 7, 8, 9, 13, 14, 15, 16))
                  End Sub)
     End Sub
 End Class
