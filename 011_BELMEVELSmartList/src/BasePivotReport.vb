@@ -22,7 +22,7 @@ Public Class BasePivotReport
     ''' <summary>
     ''' The voucher type the sales reports read.
     ''' </summary>
-    Protected mySalesVoucherType As String = "Invoice"
+    Protected mySalesVoucherType As String = "Sales"
 
     Public Sub New()
 

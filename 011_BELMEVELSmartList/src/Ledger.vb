@@ -26,6 +26,12 @@ Public Class Ledger
             Return getSortedColumns()
         End Get
     End Property
+    ''' <summary>
+    ''' Deletes the row's ledger (ledger names are unique), kept for Restore Deleted Data.
+    ''' </summary>
+    Public Overrides Sub DeleteSelectedItem(ByVal dr As DataRow)
+        frmSmartList.DeleteAndKeep("LEDGER", "Name", dr("Name Of Ledger"), Name() & ": " & dr("Name Of Ledger").ToString())
+    End Sub
     Public Overrides Function UniqueIdentifier() As String
         Return ReportFactory.GetAddInAttribute(Me.GetType).SmartList.ID
     End Function

@@ -11,6 +11,13 @@ Public Class RestoreMasters
         Title = "Restore Masters"
     End Function
 
+    ''' <summary>
+    ''' The restore window's type list shows the title.
+    ''' </summary>
+    Public Overrides Function ToString() As String
+        Return Title()
+    End Function
+
     Public Function GetData() As System.Data.DataSet Implements IRestoreData.GetData
         Dim obj As IBaseEntity
         Dim WindowID As String

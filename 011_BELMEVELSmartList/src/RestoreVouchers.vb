@@ -7,6 +7,13 @@ Public Class RestoreVouchers
         Title = "Restore Vouchers"
     End Function
 
+    ''' <summary>
+    ''' The restore window's type list shows the title.
+    ''' </summary>
+    Public Overrides Function ToString() As String
+        Return Title()
+    End Function
+
     Public Function GetData() As System.Data.DataSet Implements IRestoreData.GetData
         Dim dt As Data.DataTable
         Dim sql As String

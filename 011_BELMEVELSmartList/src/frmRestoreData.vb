@@ -88,6 +88,7 @@ Public Class frmRestoreData
 
     Private Sub barClose_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barClose.ItemClick
         WCLcs.SML.Lib.Tree.CloseTabIfOpened(TPPIAPI.MENUSCodes.RESTORE_DATA)
+        Me.Close()
     End Sub
 
 

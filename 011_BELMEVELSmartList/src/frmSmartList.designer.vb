@@ -248,7 +248,9 @@ Partial Class frmSmartList
     '
     'BarSubExport
     '
+    Me.BarSubExport.Caption = "Export"
     Me.BarSubExport.Id = 10
+    Me.BarSubExport.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonExcel), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonPDF), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonHTML), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonMHT), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonRTF), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonText)})
     Me.BarSubExport.Name = "BarSubExport"
     Me.BarSubExport.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionInMenu
     '
@@ -419,12 +421,17 @@ Partial Class frmSmartList
     'rpgActions
     '
     Me.rpgActions.AllowTextClipping = False
+    Me.rpgActions.ItemLinks.Add(Me.BarButtonFilter)
+    Me.rpgActions.ItemLinks.Add(Me.BarButtonGroupByBox)
+    Me.rpgActions.ItemLinks.Add(Me.BarButtonColumnChooser)
+    Me.rpgActions.ItemLinks.Add(Me.bbiDelete)
     Me.rpgActions.Name = "rpgActions"
     Me.rpgActions.Text = "Actions"
     '
     'rpgModify
     '
     Me.rpgModify.AllowTextClipping = False
+    Me.rpgModify.ItemLinks.Add(Me.bbiCustomise)
     Me.rpgModify.Name = "rpgModify"
     Me.rpgModify.Text = "Modify"
     '
@@ -437,18 +444,21 @@ Partial Class frmSmartList
     'rpgCustomise
     '
     Me.rpgCustomise.AllowTextClipping = False
+    Me.rpgCustomise.ItemLinks.Add(Me.BarButtonSave)
     Me.rpgCustomise.Name = "rpgCustomise"
     Me.rpgCustomise.Text = "Customise"
     '
     'rpgReports
     '
     Me.rpgReports.AllowTextClipping = False
+    Me.rpgReports.ItemLinks.Add(Me.bsiReports)
     Me.rpgReports.Name = "rpgReports"
     Me.rpgReports.Text = "Reports"
     '
     'rpgClose
     '
     Me.rpgClose.AllowTextClipping = False
+    Me.rpgClose.ItemLinks.Add(Me.BarButtonClose)
     Me.rpgClose.Name = "rpgClose"
     Me.rpgClose.Text = "Close"
     '
@@ -472,6 +482,8 @@ Partial Class frmSmartList
     'rpgPrint
     '
     Me.rpgPrint.AllowTextClipping = False
+    Me.rpgPrint.ItemLinks.Add(Me.BarButtonPreview)
+    Me.rpgPrint.ItemLinks.Add(Me.BarSubExport)
     Me.rpgPrint.Name = "rpgPrint"
     Me.rpgPrint.Text = "Print"
     '

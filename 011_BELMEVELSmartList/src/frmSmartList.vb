@@ -14,6 +14,7 @@ Imports System.IO
 
 <ColorScheme(905)> Public Class frmSmartList
 	Inherits DevExpress.XtraEditors.XtraForm
+	Implements IBaseEntity
 #Region " Variables "
 	Private SLI As ISmartListReport
 	Private defaultFileName As String
@@ -88,6 +89,9 @@ Imports System.IO
 			' UserException is reported and loading goes on to FormatGrid. Any other exception is
 			' rethrown after Finally, so FormatGrid is skipped.
 			grd.BeginUpdate()
+			' A list takes the place of a pivot report shown before.
+			If pivot IsNot Nothing Then pivot.Dispose() : pivot = Nothing
+			grd.Visible = True
 			SLI = value
 			If SLI.mainView IsNot Nothing Then grd.MainView = SLI.mainView
 			CustomizeView(GridView1)
@@ -171,9 +175,94 @@ Imports System.IO
 		' Negative handles are group rows, so the prompt only appears when the first selected row
 		' is a data row. A Yes then deletes every selected row, not only the first.
 		If (GridView1.GetSelectedRows(0) >= 0) AndAlso MessageBox.Show(String.Format(GetGlobalResourceObject("InfoMessages", "DeleteSelectedRecords"), GetGlobalResourceObject("Messages", "Records")), Me.Text, MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
+			' The list deletes each record from the company (and keeps it for restoring).
+			Dim item = TryCast(SLI, BaseSmartListItem)
+			For Each h As Integer In GridView1.GetSelectedRows()
+				If item IsNot Nothing AndAlso h >= 0 Then item.DeleteSelectedItem(GridView1.GetDataRow(h))
+			Next
 			GridView1.DeleteSelectedRows()
 		End If
 	End Sub
+
+	Private Sub bbiDelete_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiDelete.ItemClick
+		DeleteSelectedItem()
+	End Sub
+#End Region
+
+#Region " Deleted records (Restore Deleted Data) "
+	''' <summary>
+	''' The window ID under which the records deleted from the smart lists are kept
+	''' (TRestoreMaster, TRestoreMasterData): RestoreMasters finds this class as "frm" + it.
+	''' </summary>
+	Friend Const DeletedDataWindowID As String = "SmartList"
+
+	''' <summary>
+	''' Deletes the row of the table whose key column holds key, in one transaction with a copy of
+	''' it (as XML) kept for Restore Deleted Data; False when there is no such row.
+	''' </summary>
+	Friend Shared Function DeleteAndKeep(ByVal table As String, ByVal keyColumn As String, ByVal key As Object, ByVal description As String) As Boolean
+		Dim dt As New DataTable(table)
+		Using da As New SqlClient.SqlDataAdapter("SELECT * FROM [" & table & "] WHERE [" & keyColumn & "] = @key", Utility.GetConnectionString())
+			da.SelectCommand.Parameters.AddWithValue("@key", key)
+			da.Fill(dt)
+		End Using
+		If dt.Rows.Count = 0 Then Return False
+		Dim xml As New StringWriter
+		dt.WriteXml(xml, XmlWriteMode.WriteSchema)
+
+		Dim keep As New BELMEVEL.General.Command("INSERT INTO TRestoreMasterData (WindowID, TableName, Description, RowData, Export) VALUES (@WindowID, @TableName, @Description, @RowData, 1)")
+		keep.Parameters.Add("@WindowID", DeletedDataWindowID)
+		keep.Parameters.Add("@TableName", table)
+		keep.Parameters.Add("@Description", description)
+		keep.Parameters.Add("@RowData", xml.ToString())
+		Dim window As New BELMEVEL.General.Command("UPDATE TRestoreMaster SET Export = 1 WHERE WindowID = @WindowID; " &
+			"INSERT INTO TRestoreMaster (WindowID, Description, Export) SELECT @WindowID, @Description, 1 WHERE NOT EXISTS (SELECT 1 FROM TRestoreMaster WHERE WindowID = @WindowID)")
+		window.Parameters.Add("@WindowID", DeletedDataWindowID)
+		window.Parameters.Add("@Description", "Smart Lists")
+		Dim delete As New BELMEVEL.General.Command("DELETE FROM [" & table & "] WHERE [" & keyColumn & "] = @key")
+		delete.Parameters.Add("@key", key)
+		Return BELMEVEL.General.BaseBrokers.Imports({keep, window, delete})
+	End Function
+
+	Public Function Title() As String Implements IBaseEntity.Title
+		Return "Smart Lists"
+	End Function
+
+	''' <summary>
+	''' The records deleted from the smart lists (Export = 1 while they are still to restore).
+	''' </summary>
+	Public Function GetDeletedData() As DataTable Implements IBaseEntity.GetDeletedData
+		Return TPPIAPI.UT.GetDataTable("SELECT * FROM TRestoreMasterData WHERE WindowID = '" & DeletedDataWindowID & "' AND Export = 1")
+	End Function
+
+	''' <summary>
+	''' For each kept record: insert it back into its table with its own key, and mark it restored.
+	''' </summary>
+	Public Function RestoreCommands(ByVal rows As DataRow()) As BELMEVEL.General.Command() Implements IBaseEntity.RestoreCommands
+		Dim commands As New List(Of BELMEVEL.General.Command)
+		For Each kept As DataRow In rows
+			Dim ds As New DataSet
+			ds.ReadXml(New StringReader(CStr(kept("RowData"))), XmlReadMode.ReadSchema)
+			Dim dt As DataTable = ds.Tables(0)
+			' Computed columns of the table cannot be written.
+			Dim schema As New DataTable
+			Using da As New SqlClient.SqlDataAdapter("SELECT * FROM [" & dt.TableName & "] WHERE 1 = 0", Utility.GetConnectionString())
+				da.FillSchema(schema, SchemaType.Source)
+			End Using
+			Dim cols = dt.Columns.Cast(Of DataColumn).Where(Function(c) schema.Columns.Contains(c.ColumnName) AndAlso (schema.Columns(c.ColumnName).AutoIncrement OrElse Not schema.Columns(c.ColumnName).ReadOnly)).ToList()
+			Dim insert As New BELMEVEL.General.Command("SET IDENTITY_INSERT [" & dt.TableName & "] ON; " &
+				"INSERT INTO [" & dt.TableName & "] (" & String.Join(", ", cols.Select(Function(c) "[" & c.ColumnName & "]")) & ") VALUES (" &
+				String.Join(", ", cols.Select(Function(c, i) "@p" & i)) & "); SET IDENTITY_INSERT [" & dt.TableName & "] OFF")
+			For i As Integer = 0 To cols.Count - 1
+				insert.Parameters.Add("@p" & i, dt.Rows(0)(cols(i)))
+			Next
+			commands.Add(insert)
+			Dim restored As New BELMEVEL.General.Command("UPDATE TRestoreMasterData SET Export = 0 WHERE ID = @ID")
+			restored.Parameters.Add("@ID", kept("ID"))
+			commands.Add(restored)
+		Next
+		Return commands.ToArray()
+	End Function
 #End Region
 
 #Region " GridControl Events"
@@ -280,10 +369,15 @@ Imports System.IO
     End Sub
 
     ' GridView's implementation of the ShowGridMenu event 
-    Private Sub GridView1_ShowGridMenu(ByVal sender As Object, ByVal e As GridMenuEventArgs)
+    Private Sub GridView1_ShowGridMenu(ByVal sender As Object, ByVal e As GridMenuEventArgs) Handles GridView1.ShowGridMenu
 
         ' Check whether the popup menu's row is a Column Header.
-
+        If e.HitInfo.HitTest <> GridHitTest.Column OrElse e.HitInfo.Column Is Nothing Then Exit Sub
+        Dim item = CreateCheckItem("Fix Column Left", e.HitInfo.Column, FixedStyle.Left, Nothing)
+        item.BeginGroup = True
+        e.Menu.Items.Add(item)
+        e.Menu.Items.Add(CreateCheckItem("Fix Column Right", e.HitInfo.Column, FixedStyle.Right, Nothing))
+        e.Menu.Items.Add(CreateCheckItem("Not Fixed", e.HitInfo.Column, FixedStyle.None, Nothing))
     End Sub
     Public Function CreateCheckItem(ByVal caption As String, ByVal column As GridColumn, ByVal groupInterval As ColumnGroupInterval) As DXMenuCheckItem
         ' The view's GroupInterval changes when the item is built, not when it is clicked.
@@ -303,7 +397,8 @@ Imports System.IO
 
     ' Menu Item click handler
     Private Sub OnFixedClick(ByVal sender As Object, ByVal e As EventArgs)
-
+        Dim info = DirectCast(DirectCast(sender, DXMenuItem).Tag, MenuInfo)
+        info.Column.Fixed = info.Style
     End Sub
 
 
@@ -429,18 +524,52 @@ Imports System.IO
 
 #Region " Form Methods "
 
-	Private Sub frmSmartList_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+	Private Sub frmSmartList_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles MyBase.KeyDown
 
 		' Check for hotkey combinations for View, Modify; Export, Report and Close
 		If e.Control = False Then Exit Sub
 		Select Case e.KeyCode
 			Case Keys.S
+				BarButtonSave_ItemClick(Nothing, Nothing)
 			Case Keys.P
+				BarButtonItemPreview_ItemClick(Nothing, Nothing)
 		End Select
 	End Sub
 
 	Private Sub frmSmartList_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 		LoadViews()
+		LoadPivotReports()
+	End Sub
+
+#End Region
+
+#Region " Pivot reports "
+	Private pivot As DevExpress.XtraPivotGrid.PivotGridControl
+
+	''' <summary>
+	''' The Reports menu lists the pivot report add-ins by title.
+	''' </summary>
+	Private Sub LoadPivotReports()
+		For Each t In ReportFactory.GetAddIns(GetType(frmSmartList).Assembly, GetType(IPivotReport))
+			Dim item As New DevExpress.XtraBars.BarButtonItem With {.Caption = ReportFactory.GetAddInAttribute(t).Pivot.Title, .Tag = t}
+			AddHandler item.ItemClick, AddressOf PivotReport_ItemClick
+			bsiReports.LinksPersistInfo.Add(New DevExpress.XtraBars.LinkPersistInfo(item))
+		Next
+	End Sub
+
+	''' <summary>
+	''' Shows the chosen pivot report, laid out in its first view, in place of the list.
+	''' </summary>
+	Private Sub PivotReport_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+		Dim report = DirectCast(Activator.CreateInstance(DirectCast(e.Item.Tag, Type)), IPivotReport)
+		If pivot IsNot Nothing Then pivot.Dispose()
+		pivot = New DevExpress.XtraPivotGrid.PivotGridControl With {.Dock = DockStyle.Fill}
+		Me.Controls.Add(pivot)
+		pivot.BringToFront()
+		grd.Visible = False
+		report.LayoutData(pivot, CStr(report.GetViewsList()(0)))
+		SharedSmartListFunctions.PivotGrid = pivot
+		BELMEVEL.GlobalFunctions.CenterControl(Me, e.Item.Caption)
 	End Sub
 
 #End Region

@@ -62,7 +62,30 @@ namespace SqlServer
             if (c.Count == 1) return o;
             int i = 1;
             Tok type = c[i++];
-            if (type.Is("AS")) { o.AddRange(c.Skip(1)); return o; }   // a computed column: name AS (expression)
+            if (type.Is("AS"))   // a computed column: name AS (expression)
+            {
+                // AS CAST(expression AS type) gives the column its type: SQLite's "type AS (expression)"
+                int k = 2;
+                while (k < c.Count && c[k].IsOp("(")) k++;
+                if (k + 1 < c.Count && c[k].Is("CAST") && c[k + 1].IsOp("("))
+                {
+                    int close = Close(c, k + 1), d = 0, asAt = -1;
+                    for (int j = k + 2; j < close; j++)
+                    {
+                        if (c[j].IsOp("(")) d++; else if (c[j].IsOp(")")) d--;
+                        else if (d == 0 && c[j].Is("AS")) asAt = j;
+                    }
+                    if (asAt > 0)
+                    {
+                        var castType = c.GetRange(asAt + 1, close - asAt - 1);
+                        o.AddRange(castType);
+                        if (IsTextType(castType[0].Text)) o.Add(Raw("COLLATE NOCASE"));
+                        o.Add(Raw("AS")); o.Add(c[k + 1]); o.AddRange(c.GetRange(k + 2, asAt - k - 2)); o.Add(c[close]);
+                        return o;
+                    }
+                }
+                o.AddRange(c.Skip(1)); return o;
+            }
             var typeToks = new List<Tok> { type };
             if (i < c.Count && c[i].IsOp("(")) { int e = Close(c, i); if (!c[i + 1].Is("MAX")) typeToks.AddRange(c.GetRange(i, e - i + 1)); i = e + 1; }
             if (identity) { o.Add(Raw("INTEGER PRIMARY KEY AUTOINCREMENT")); }

@@ -63,7 +63,7 @@ Public Class SmartListTablesTests
 
     <Fact>
     Public Sub LedgerListShowsTheLedgers()
-        Insert("INSERT INTO LEDGER (Name, [Name Of Ledger], Telephone) VALUES (@n, @n, '555')", "Acme Traders")
+        Insert("INSERT INTO LEDGER (Name, Telephone) VALUES (@n, '555')", "Acme Traders")
         Assert.Contains("Acme Traders", Column(New Ledger, "Name Of Ledger"))
     End Sub
 

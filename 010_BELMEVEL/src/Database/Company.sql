@@ -1301,3 +1301,18 @@ CREATE VIEW tmpCancelledvch AS SELECT * FROM Vouchers WHERE IsCancelled = 1
 GO
 CREATE VIEW tmpVchType AS SELECT VoucherTypesID AS Type_ID, Name FROM VoucherTypes
 GO
+
+-- w19s (011 smart lists, restore, pivots; 008 charts): the ledger list's [Name Of Ledger] is the
+-- ledger's Name (the masters and the bridge write Name); the rows deleted from
+-- the smart lists, kept for Restore Deleted Data (table, row as XML; Export = 1 until restored).
+ALTER TABLE LEDGER DROP COLUMN [Name Of Ledger]
+GO
+ALTER TABLE LEDGER ADD [Name Of Ledger] AS CAST(Name AS nvarchar(255))
+GO
+CREATE TABLE TRestoreMasterData (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, WindowID nvarchar(50) NOT NULL, TableName nvarchar(128) NOT NULL, Description nvarchar(255) NULL, RowData nvarchar(max) NULL, Export bit NOT NULL DEFAULT 1)
+GO
+-- The sales pivots (011 Sales by Category, Sales by Customer, ...): the item lines of the
+-- vouchers (InventoryAllocation) with their item, party, date and voucher type (VoucherTypes as
+-- the bridge writes them, else the company's VoucherType list).
+CREATE VIEW vw_BELMEVEL_SalesReportDatewise AS SELECT si.Name AS Stock_Item_Name, CAST(NULL AS nvarchar(255)) AS Stock_Group_Name, v.VoucherDate AS [Date], i.Quantity AS Quantity_Billed, i.Amount, i.Rate, MONTH(v.VoucherDate) AS [Month], YEAR(v.VoucherDate) AS [Year], l.Name AS Ledger_Name, v.VoucherNumber AS Voucher_No, COALESCE(t.Name, vt.Name) AS Voucher_Type_Name FROM InventoryAllocation i JOIN Vouchers v ON v.VouchersID = i.VouchersID LEFT JOIN VoucherTypes t ON t.VoucherTypesID = v.VoucherTypesID LEFT JOIN VoucherType vt ON vt.VoucherType_Id = v.VoucherTypesID LEFT JOIN tblStockItem si ON si.ID = i.StockItemsID LEFT JOIN LEDGER l ON l.ID = v.PartyLedgerID
+GO

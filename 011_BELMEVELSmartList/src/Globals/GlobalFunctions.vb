@@ -4,11 +4,11 @@ Namespace Global.BELMEVEL
     ''' </summary>
     Public Module GlobalFunctions
         ''' <summary>
-        ''' Gives the window the title and centres it on the screen.
+        ''' Gives the window the title and centres it on the screen (a child window in its parent).
         ''' </summary>
         Public Sub CenterControl(ByVal window As Form, ByVal title As String)
             window.Text = title
-            Dim area = Screen.FromControl(window).WorkingArea
+            Dim area = If(window.Parent IsNot Nothing, window.Parent.ClientRectangle, Screen.FromControl(window).WorkingArea)
             window.Location = New Point(area.Left + (area.Width - window.Width) \ 2, area.Top + (area.Height - window.Height) \ 2)
         End Sub
 

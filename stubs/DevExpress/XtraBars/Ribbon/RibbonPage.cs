@@ -7,7 +7,7 @@ namespace DevExpress.XtraBars.Ribbon
     public class RibbonPage : TabPage
     {
         public int MergeOrder { get; set; }
-        private readonly FlowLayoutPanel panel = new FlowLayoutPanel { Dock = DockStyle.Fill, WrapContents = false };
+        private readonly FlowLayoutPanel panel = new FlowLayoutPanel { Dock = DockStyle.Fill, WrapContents = false, AutoScroll = true };   // groups past the width scroll
 
         public RibbonPage() { Controls.Add(panel); }
 

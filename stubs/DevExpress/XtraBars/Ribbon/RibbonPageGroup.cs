@@ -17,6 +17,14 @@ namespace DevExpress.XtraBars.Ribbon
         }
 
         public RibbonPageGroupItemLinkCollection ItemLinks { get; private set; }
+
+        /// <summary>A group with links is as wide as its buttons (and caption); an empty one keeps its size.</summary>
+        public override System.Drawing.Size GetPreferredSize(System.Drawing.Size proposedSize)
+        {
+            if (ItemLinks.Count == 0) return base.GetPreferredSize(proposedSize);
+            var p = panel.GetPreferredSize(System.Drawing.Size.Empty);
+            return new System.Drawing.Size(System.Math.Max(p.Width + 6, TextRenderer.MeasureText(Text ?? "", Font).Width + 12), p.Height + 19);
+        }
         public bool AllowTextClipping { get; set; } = true;
         public bool ShowCaptionButton { get; set; } = true;
     }

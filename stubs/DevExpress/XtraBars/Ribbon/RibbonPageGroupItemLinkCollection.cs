@@ -15,11 +15,20 @@ namespace DevExpress.XtraBars.Ribbon
         {
             base.InsertItem(index, item);
             var button = new Button { Text = item.Caption, AutoSize = true, Image = item.LargeGlyph ?? item.Glyph, TextImageRelation = TextImageRelation.ImageAboveText };
+            button.HandleCreated += delegate { button.Text = item.Caption; };   // a caption set after the link
             button.Click += delegate
             {
                 var entry = item.CreateToolStripItem() as ToolStripMenuItem;
                 if (entry == null || !entry.HasDropDownItems) { item.PerformClick(); return; }
-                entry.DropDown.Show(button, 0, button.Height);
+                // a menu of its own whose entries click the item's entries (the item's own drop-down,
+                // shown without an owner, does not stay open under Mono)
+                var menu = new ContextMenuStrip();
+                foreach (ToolStripItem t in entry.DropDownItems)
+                {
+                    var src = t;
+                    menu.Items.Add(src is ToolStripSeparator ? (ToolStripItem)new ToolStripSeparator() : new ToolStripMenuItem(src.Text, src.Image, delegate { src.PerformClick(); }) { Enabled = src.Enabled });
+                }
+                menu.Show(button, 0, button.Height);
             };
             host.Controls.Add(button);
         }

@@ -34,7 +34,9 @@ namespace DevExpress.XtraGrid.Columns
         public int VisibleIndex { get { return visibleIndex; } set { visibleIndex = value; visible = value >= 0; Apply(); } }
         public int Width { get { return width; } set { width = value; Apply(); } }
         public FixedStyle Fixed { get { return fixedStyle; } set { fixedStyle = value; Apply(); } }
-        public int GroupIndex { get; set; } = -1;
+        private int groupIndex = -1;
+        /// <summary>The column's place among the grouped columns (-1: not grouped); the view regroups.</summary>
+        public int GroupIndex { get { return groupIndex; } set { groupIndex = value; if (View != null) View.ApplyGrouping(); } }
         public ColumnFilterMode FilterMode { get; set; }
         public FormatInfo DisplayFormat { get; private set; }
         public GridSummaryItem SummaryItem { get; private set; }

@@ -189,6 +189,18 @@ namespace DevExpress.XtraGrid.Views.Base
             }
         }
 
+        /// <summary>Regroups the rows after a column's GroupIndex changed.</summary>
+        protected internal virtual void ApplyGrouping() { ApplySort(); }
+
+        /// <summary>The grouped columns in GroupIndex order.</summary>
+        public List<GridColumn> GroupedColumns()
+        {
+            List<GridColumn> g = new List<GridColumn>();
+            foreach (GridColumn c in Columns) if (c.GroupIndex >= 0) g.Add(c);
+            g.Sort((a, b) => a.GroupIndex.CompareTo(b.GroupIndex));
+            return g;
+        }
+
         /// <summary>Sorts the grid's data by the sorted columns, in SortIndex order.</summary>
         protected internal void ApplySort()
         {
@@ -196,6 +208,9 @@ namespace DevExpress.XtraGrid.Views.Base
             DataTable t = DataTableOf(GridControl.DataSource);
             if (t == null) return;
             List<string> parts = new List<string>();
+            // grouped columns sort first, in GroupIndex order
+            foreach (GridColumn g in GroupedColumns())
+                if (t.Columns.Contains(g.FieldName)) parts.Add("[" + g.FieldName + "]" + (g.SortOrder == DevExpress.Data.ColumnSortOrder.Descending ? " DESC" : " ASC"));
             foreach (GridColumnSortInfo s in SortInfo)
                 if (s.SortOrder != DevExpress.Data.ColumnSortOrder.None && t.Columns.Contains(s.Column.FieldName))
                     parts.Add("[" + s.Column.FieldName + "]" + (s.SortOrder == DevExpress.Data.ColumnSortOrder.Descending ? " DESC" : " ASC"));

@@ -1,6 +1,8 @@
 // Stand-in for DevExpress.XtraGrid.Views.Grid.GridView (DevExpress.XtraGrid): the table view of
 // a GridControl: options, hit tests, column chooser and filter editor over the grid's rows.
-// Grouping and master-detail rows are not shown: those calls keep their state only. It
+// Grouped columns sort the rows first and each group's first row shows a band with the group's
+// values and row count; a column header's right-click menu (ShowGridMenu) sorts, groups and opens
+// the column chooser. Master-detail rows are not shown: those calls keep their state only. It
 // forwards the grid's cell formatting, row painting, editing and validating as the view's
 // events, and applies Editable, AllowColumnResizing and AllowColumnMoving to the grid.
 using System;
@@ -93,6 +95,32 @@ namespace DevExpress.XtraGrid.Views.Grid
                 CustomDrawCell(this, a);
                 e.Handled = a.Handled;
             };
+            grid.ColumnHeaderMouseClick += delegate (object s, DataGridViewCellMouseEventArgs e)
+            {
+                if (grid.MainView != this || e.Button != MouseButtons.Right || e.ColumnIndex < 0) return;
+                GridColumn column = ColumnOf(grid.Columns[e.ColumnIndex]);
+                if (column == null) return;
+                DevExpress.Utils.Menu.DXPopupMenu menu = new DevExpress.Utils.Menu.DXPopupMenu();
+                menu.Items.Add(new DevExpress.Utils.Menu.DXMenuItem("Sort Ascending", delegate { ClearSorting(); column.SortOrder = DevExpress.Data.ColumnSortOrder.Ascending; }));
+                menu.Items.Add(new DevExpress.Utils.Menu.DXMenuItem("Sort Descending", delegate { ClearSorting(); column.SortOrder = DevExpress.Data.ColumnSortOrder.Descending; }));
+                menu.Items.Add(new DevExpress.Utils.Menu.DXMenuItem(column.GroupIndex >= 0 ? "UnGroup" : "Group By This Column", delegate { column.GroupIndex = column.GroupIndex >= 0 ? -1 : GroupedColumns().Count; }));
+                menu.Items.Add(new DevExpress.Utils.Menu.DXMenuItem("Column Chooser", delegate { ColumnsCustomization(); }));
+                GridMenuEventArgs a = new GridMenuEventArgs(new GridHitInfo { HitTest = GridHitTest.Column, Column = column }, menu);
+                OnShowGridMenu(a);
+                if (a.Allow) menu.ShowPopup(grid, grid.PointToClient(Cursor.Position));
+            };
+            grid.RowPostPaint += delegate (object s, DataGridViewRowPostPaintEventArgs e)
+            {
+                List<GridColumn> g = GroupedColumns();
+                if (grid.MainView != this || g.Count == 0 || !IsFirstOfGroup(e.RowIndex, g)) return;
+                int n = 1;
+                while (e.RowIndex + n < grid.Rows.Count && !IsFirstOfGroup(e.RowIndex + n, g)) n++;
+                Rectangle band = new Rectangle(e.RowBounds.X, e.RowBounds.Y, e.RowBounds.Width, GroupBand);
+                e.Graphics.FillRectangle(SystemBrushes.ControlLight, band);
+                List<string> parts = new List<string>();
+                foreach (GridColumn c in g) parts.Add((string.IsNullOrEmpty(c.Caption) ? c.FieldName : c.Caption) + ": " + Convert.ToString(GetRowCellValue(e.RowIndex, c)));
+                e.Graphics.DrawString(string.Join(", ", parts) + " (" + n + (n == 1 ? " item)" : " items)"), grid.Font, SystemBrushes.ControlText, band.X + 4, band.Y + 3);
+            };
             grid.CellValidating += delegate (object s, DataGridViewCellValidatingEventArgs e)
             {
                 if (grid.MainView != this || ValidatingEditor == null) return;
@@ -102,6 +130,37 @@ namespace DevExpress.XtraGrid.Views.Grid
                 e.Cancel = !a.Valid;
             };
         }
+
+        private const int GroupBand = 20;
+        private bool bandsShown;
+
+        private bool IsFirstOfGroup(int row, List<GridColumn> g)
+        {
+            if (row <= 0) return true;
+            foreach (GridColumn c in g)
+                if (!Equals(GetRowCellValue(row, c), GetRowCellValue(row - 1, c))) return true;
+            return false;
+        }
+
+        /// <summary>Gives the first row of each group room for its band.</summary>
+        private void LayoutGroupRows()
+        {
+            GridControl grid = GridControl;
+            if (grid == null || grid.MainView != this) return;
+            List<GridColumn> g = GroupedColumns();
+            if (g.Count == 0 && !bandsShown) return;   // rows of a view never grouped keep their heights
+            bandsShown = g.Count > 0;
+            foreach (DataGridViewRow r in grid.Rows)
+            {
+                bool first = g.Count > 0 && IsFirstOfGroup(r.Index, g);
+                r.DefaultCellStyle.Padding = new Padding(0, first ? GroupBand : 0, 0, 0);
+                r.Height = grid.RowTemplate.Height + (first ? GroupBand : 0);
+            }
+        }
+
+        protected internal override void SyncWithGrid() { base.SyncWithGrid(); LayoutGroupRows(); }
+
+        protected internal override void ApplyGrouping() { base.ApplyGrouping(); LayoutGroupRows(); OnEndGrouping(); }
 
         public void SetRowCellValue(int rowHandle, string fieldName, object value)
         {
