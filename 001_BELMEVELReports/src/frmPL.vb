@@ -230,7 +230,7 @@ Partial Public Class frmPL
     End Sub
 
     ' Refreshing the Report here
-    Public Sub RefreshReport(ByVal sender As Object)
+    Public Sub RefreshReport(ByVal sender As Object) Implements IReportForm.RefreshReport
         ' Clear the Report & Fill it Again 
 
         UpdateReport()
@@ -258,10 +258,13 @@ Partial Public Class frmPL
         Return Nothing
     End Function
 
-    Public Sub SetParam(Optional ByVal fileName As String = "")
+    Public Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
+        SetParam(New ParamProfitLoss With {.StartDate = New Date(Today.Year, 1, 1), .EndDate = Today})
     End Sub
 
-    Public Sub SetParam(ByVal Options As Object)
+    Public Sub SetParam(ByVal Options As Object) Implements IReportForm.SetParam
+        DisplayOptions = CType(Options, ParamProfitLoss)
+        MyBase.Options = Options
     End Sub
 
 #End Region
@@ -275,7 +278,36 @@ Partial Public Class frmPL
 
 #Region "Reports interface Methods"
 
-    Public Sub UpdateReport()
+    ''' <summary>
+    ''' Lists the expense groups, then the income groups of the period (DisplayPL), each followed by
+    ''' its ledgers, and the nett profit (income less expenses) as the total.
+    ''' </summary>
+    Public Sub UpdateReport() Implements IReportForm.UpdateReport
+        data = ParamProfitLoss.DisplayPL(DisplayOptions)
+        Dim rows As New List(Of KeyValuePair(Of String, Decimal))
+        Dim expenses, income As Decimal
+        For Each g As Row In data.Rows
+            rows.Add(New KeyValuePair(Of String, Decimal)(g.Name, g.Amount))
+            For Each l As Row In g.Rows
+                rows.Add(New KeyValuePair(Of String, Decimal)("    " & l.Name, l.Amount))
+            Next
+            If g.bShowInLeftColumn Then expenses += g.Amount Else income += g.Amount
+        Next
+        cNett = income - expenses
+        grd.ColCount = 2
+        grd.RowCount = rows.Count
+        grd.Alpha(0, 1) = "Particulars"
+        grd.Alpha(0, 2) = "Amount"
+        grd.ColWidth(1) = 220
+        For i As Integer = 0 To rows.Count - 1
+            grd.Alpha(i + 1, 1) = rows(i).Key
+            grd.Float(i + 1, 2) = rows(i).Value
+        Next
+        grdGT.ColCount = 2
+        grdGT.RowCount = 1
+        grdGT.Alpha(0, 1) = If(cNett >= 0, "Nett Profit", "Nett Loss")
+        grdGT.Float(0, 2) = Math.Abs(cNett)
+        Text = GetReportTitle()
     End Sub
 
     Public Function GetDateRange() As String
@@ -287,11 +319,11 @@ Partial Public Class frmPL
     End Function
 
     Public Function GetGrids() As Syncfusion.Windows.Forms.Grid.GridControl()
-        Return Nothing
+        Return New Syncfusion.Windows.Forms.Grid.GridControl() {grd, grdGT}
     End Function
 
     Public Function GetReportTitle() As String
-        Return Nothing
+        Return "Profit & Loss A/c"
     End Function
 
     Public Sub ResizeToFit()
@@ -449,11 +481,31 @@ Public Class ParamProfitLoss
     End Sub
 
     ''' <summary>
-    ''' The profit and loss figures for options. No builder fills them from the ledgers yet (there
-    ''' is none in the project), so the data comes back empty.
+    ''' The profit and loss figures for options: one Row per primary group of an expense (Nature 2,
+    ''' left column) or income (Nature 3) nature with the ledgers under it (and its sub-groups) as
+    ''' child rows; Amount is the period's debits less credits for an expense, credits less debits
+    ''' for an income (vouchers not cancelled, not optional).
     ''' </summary>
     Public Shared Function DisplayPL(ByVal options As ParamProfitLoss) As Collection.BalanceSheet.Data
-        Return New Collection.BalanceSheet.Data
+        Dim data As New Collection.BalanceSheet.Data
+        Dim dt As DataTable = New DBMisc().GetDataTableSQL(
+            "SELECT p.GroupID, p.Name AS GroupName, p.Nature, l.Name, SUM(CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END) AS Amount " &
+            "FROM AccountingAllocations a INNER JOIN Vouchers v ON v.VouchersID = a.VouchersID INNER JOIN LEDGER l ON l.ID = a.LedgerID " &
+            "INNER JOIN [Group] g ON g.GroupID = l.ParentID INNER JOIN [Group] p ON p.GroupID = CASE WHEN g.ParentID = 0 THEN g.GroupID ELSE g.ParentID END " &
+            "WHERE v.IsCancelled = 0 AND v.IsOptional = 0 AND v.VoucherDate >= @p0 AND v.VoucherDate <= @p1 AND p.Nature IN (2, 3) " &
+            "GROUP BY p.GroupID, p.Name, p.Nature, l.Name ORDER BY p.Nature, p.GroupID, l.Name", options.StartDate, options.EndDate)
+        For Each r As DataRow In dt.Rows
+            Dim sign As Decimal = If(CInt(r("Nature")) = 2, 1D, -1D)
+            Dim group As Collection.BalanceSheet.Row = data.Rows.Cast(Of Collection.BalanceSheet.Row)().FirstOrDefault(Function(x) x.ID = r("GroupID").ToString())
+            If group Is Nothing Then
+                group = New Collection.BalanceSheet.Row With {.ID = r("GroupID").ToString(), .Name = r("GroupName").ToString(), .Nature = If(sign > 0, "Expenses", "Income"), .bShowInLeftColumn = sign > 0, .Expandable = True, .Rows = New Collection.BalanceSheet.RowCollection}
+                data.Rows.Add(group)
+            End If
+            Dim amount As Decimal = sign * CDec(r("Amount"))
+            group.Rows.Add(New Collection.BalanceSheet.Row With {.Name = r("Name").ToString(), .Amount = amount})
+            group.Amount += amount
+        Next
+        Return data
     End Function
 End Class
 

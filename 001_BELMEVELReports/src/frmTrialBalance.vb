@@ -41,7 +41,7 @@ Public Class frmTrialBalance
     Public Overrides Sub UpdateReport()
         Dim data As MainRow = CType(New TrialBalanceData(DisplayOptions).GetData(), MainRow)
         grd.ColCount = ECOL.CR_AMOUNT
-        grd.RowCount = data.Rows.Count + 1
+        grd.RowCount = data.Rows.Count
         grd.Alpha(0, ECOL.PARTICULARS) = "Particulars"
         grd.Alpha(0, ECOL.DR_AMOUNT) = "Debit"
         grd.Alpha(0, ECOL.CR_AMOUNT) = "Credit"

@@ -178,4 +178,24 @@ Public Class ReportsR1Tests
                      Assert.Equal(29000D, Grid(report, "grdGT").Float(0, 3))
                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub R9ProfitAndLossListsIncomeAndExpenseGroupsAndTheNettProfit()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("PL")
+                     Customize(main, Sub(dlg) Period(dlg, New Date(2026, 12, 1), New Date(2026, 12, 31)))
+                     Assert.Equal(New String() {"Indirect Expenses 3000", "Rent 3000", "Sales Accounts 20000", "Sales 20000"}, Rows(Grid(report, "grd"), 1, 2).Select(Function(x) x.Trim()).ToArray())
+                     Assert.Equal("Nett Profit 17000", Grid(report, "grdGT")(0, 1).Text & " " & Grid(report, "grdGT").Float(0, 2))
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub R12TrialBalanceF12ChangesTheDateItIsDrawnUpTo()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("TrialBalance")
+                     Assert.Equal(70000D, Grid(report, "grdGT").Float(0, 2))
+                     Customize(main, Sub(dlg) Period(dlg, New Date(2025, 4, 1), New Date(2025, 12, 31)))
+                     Assert.Equal(New String() {"Capital 0 50000", "Cash 50000 0"}, Rows(Grid(report, "grd"), 1, 2, 3))
+                 End Sub)
+    End Sub
 End Class
