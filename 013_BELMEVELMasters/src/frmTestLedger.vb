@@ -264,6 +264,7 @@ Partial Public Class frmTestLedger
         ' Naming Temporary Pass till combo boxes are changing indexe
         ledger.Name = "Ledger"
         txtName.Text = ""
+        cmbGroups.SelectedIndex = -1
         ShowLedgerValues(ledger)
 
         FillCalcMethodCombo()
@@ -1002,6 +1003,7 @@ Partial Public Class frmTestLedger
         Dim rows As DataRow() = mLedgerDataTable.Select("ID = '" & mKey & "'")
         SetObjectAndGetDRCR(ledger, mName, cmbUnderView.SelectedIndex, If(rows.Length = 0, 0, mLedgerDataTable.Rows.IndexOf(rows(0))))
         txtName.Text = ledger.Name
+        ClearError(txtName)
         cmbGroups.SelectedValue = ledger.ParentID
         ShowLedgerValues(ledger)
         ModeCA = eSaveModeType.Alter

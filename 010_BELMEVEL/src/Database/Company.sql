@@ -1365,6 +1365,33 @@ CREATE TABLE FBTCategory (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarch
 GO
 CREATE TABLE FBTCategoryRate (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, MasterID int NULL, AssesseeCategory nvarchar(255) NULL, ApplicableFrom nvarchar(50) NULL, EligiblePercentage nvarchar(50) NULL)
 GO
+-- w12: a ledger's credit limit and due days (013 frmCreditLimit, Ledger.CreditLimit/BillCreditPeriod) and the
+-- other values of the ledger screen its entity keeps (Ledger: bill-wise, cost centres, inventory values
+-- affected, tax numbers, bank account).
+ALTER TABLE LEDGER ADD CreditLimit decimal(18,4) NULL
+GO
+ALTER TABLE LEDGER ADD BillCreditPeriod int NULL
+GO
+ALTER TABLE LEDGER ADD IsBillwiseOn bit NULL
+GO
+ALTER TABLE LEDGER ADD IsCostCentresOn bit NULL
+GO
+ALTER TABLE LEDGER ADD AffectsStock bit NULL
+GO
+ALTER TABLE LEDGER ADD IncomeTaxNumber nvarchar(50) NULL
+GO
+ALTER TABLE LEDGER ADD SalesTaxNumber nvarchar(50) NULL
+GO
+ALTER TABLE LEDGER ADD VATTINNumber nvarchar(50) NULL
+GO
+ALTER TABLE LEDGER ADD BankDetails nvarchar(100) NULL
+GO
+-- w12: a customer's address (013 frmCustomerLedger; the fields of LedgerAddressDetail).
+ALTER TABLE LedgerAddressDetail ADD Company nvarchar(255) NULL, ContactPerson nvarchar(255) NULL, Address nvarchar(1000) NULL, City nvarchar(100) NULL, State nvarchar(100) NULL, PinCode nvarchar(20) NULL, Country nvarchar(100) NULL, BusinessPhone nvarchar(50) NULL, BusinessPhone2 nvarchar(50) NULL, MobileNo nvarchar(50) NULL, Fax nvarchar(50) NULL, EMail nvarchar(100) NULL, HomePhone nvarchar(50) NULL, HomePhone2 nvarchar(50) NULL
+GO
+-- w12: the discount (percent) of an item's rate in a price list (013 frmPriceList).
+ALTER TABLE Price_List_Item ADD Discount decimal(18,4) NULL
+GO
 -- w16 (001 reports R1-R23): the lists the report options dialogs fill (ledgers of a group, or all
 -- with -1; groups).
 CREATE PROCEDURE usp_RCP_DayBook_Get @iGroupID int AS
@@ -1567,33 +1594,6 @@ INSERT INTO VoucherTypes (VoucherTypesID, VoucherTypesAbbr, Name) VALUES
  (20, 'Rev Jrnl', 'Reversing Journal'), (21, 'Sales Order', 'Sales Order'), (22, 'Sales Plan', 'Sales Plan'), (23, 'Stk Jrnl', 'Stock Journal'),
  (24, 'Jrnl', 'TDS Journal'), (25, 'Pymt', 'TDS Payment'), (26, 'Stk Jrnl', 'Manufacturing Journal')
 SET IDENTITY_INSERT VoucherTypes OFF
-GO
--- w12: a ledger's credit limit and due days (013 frmCreditLimit, Ledger.CreditLimit/BillCreditPeriod) and the
--- other values of the ledger screen its entity keeps (Ledger: bill-wise, cost centres, inventory values
--- affected, tax numbers, bank account).
-ALTER TABLE LEDGER ADD CreditLimit decimal(18,4) NULL
-GO
-ALTER TABLE LEDGER ADD BillCreditPeriod int NULL
-GO
-ALTER TABLE LEDGER ADD IsBillwiseOn bit NULL
-GO
-ALTER TABLE LEDGER ADD IsCostCentresOn bit NULL
-GO
-ALTER TABLE LEDGER ADD AffectsStock bit NULL
-GO
-ALTER TABLE LEDGER ADD IncomeTaxNumber nvarchar(50) NULL
-GO
-ALTER TABLE LEDGER ADD SalesTaxNumber nvarchar(50) NULL
-GO
-ALTER TABLE LEDGER ADD VATTINNumber nvarchar(50) NULL
-GO
-ALTER TABLE LEDGER ADD BankDetails nvarchar(100) NULL
-GO
--- w12: a customer's address (013 frmCustomerLedger; the fields of LedgerAddressDetail).
-ALTER TABLE LedgerAddressDetail ADD Company nvarchar(255) NULL, ContactPerson nvarchar(255) NULL, Address nvarchar(1000) NULL, City nvarchar(100) NULL, State nvarchar(100) NULL, PinCode nvarchar(20) NULL, Country nvarchar(100) NULL, BusinessPhone nvarchar(50) NULL, BusinessPhone2 nvarchar(50) NULL, MobileNo nvarchar(50) NULL, Fax nvarchar(50) NULL, EMail nvarchar(100) NULL, HomePhone nvarchar(50) NULL, HomePhone2 nvarchar(50) NULL
-GO
--- w12: the discount (percent) of an item's rate in a price list (013 frmPriceList).
-ALTER TABLE Price_List_Item ADD Discount decimal(18,4) NULL
 GO
 -- w17 (001 reports R24-R46): the stock lines of live vouchers as the inventory, order and statutory
 -- reports read them: each item line (InventoryAllocation) with its voucher, voucher type and kind
