@@ -56,10 +56,23 @@ Public Class frmChartsGallery
         ' Opens the window on the Design page.
         rcChart.SelectedPage = rpDesign
 
+        ' The chart types ChartType knows, as the Change Chart Type gallery offers them.
+        Dim types As New GalleryItemGroup
+        For Each typeName As String In {"Area", "Line", "Bar", "Pie", "Bar3D", "Point"}
+            types.Items.Add(New GalleryItem With {.Caption = typeName})
+        Next
+        gddChartType.Gallery.Groups.Add(types)
+
+        ' The window that opened the designer fills the chart.
+        RaiseEvent GetChartData(Me, ChartControl1)
+
 
     End Sub
 
     'Chart Type
+    Private Sub bbiChangeChartType_ItemClick(sender As Object, e As ItemClickEventArgs) Handles bbiChangeChartType.ItemClick
+        gddChartType.ShowPopup(Cursor.Position)
+    End Sub
     Private Sub gddChartType_GalleryItemClick(sender As Object, e As GalleryItemClickEventArgs) Handles gddChartType.GalleryItemClick
         ' The clicked item's caption selects the view. Gallery items need captions that match the
         ' names in ChartType.
@@ -397,12 +410,12 @@ Public Class frmChartsGallery
 #End Region
 
     'ChartTitle
-    Private Sub bbiChartTitleNone_ItemClick(sender As Object, e As ItemClickEventArgs)
+    Private Sub bbiChartTitleNone_ItemClick(sender As Object, e As ItemClickEventArgs) Handles bbiChartTitleNone.ItemClick
         ' Only the first of the three titles added in the designer is hidden. The other two and
         ' the TitleTemplate stay as they are.
         ChartControl1.Titles(0).Visible = False
     End Sub
-    Private Sub bbiChartTitleAboveChart_ItemClick(sender As Object, e As ItemClickEventArgs)
+    Private Sub bbiChartTitleAboveChart_ItemClick(sender As Object, e As ItemClickEventArgs) Handles bbiChartTitleAboveChart.ItemClick
         ' Shows the same first title again. This handler and the None handler must keep using the
         ' same index.
         ChartControl1.Titles(0).Visible = True
@@ -467,7 +480,7 @@ Public Class frmChartsGallery
 
     End Sub
     'Legend
-    Private Sub bbiLegendShowLegendBottom_ItemClick(sender As Object, e As ItemClickEventArgs)
+    Private Sub bbiLegendShowLegendBottom_ItemClick(sender As Object, e As ItemClickEventArgs) Handles bbiLegendShowLegendBottom.ItemClick
         ' The Outside alignments place the legend beside the plot area.
         ChartControl1.Legend.AlignmentHorizontal = DevExpress.XtraCharts.LegendAlignmentHorizontal.Center
         ChartControl1.Legend.AlignmentVertical = DevExpress.XtraCharts.LegendAlignmentVertical.BottomOutside
@@ -477,21 +490,21 @@ Public Class frmChartsGallery
 
     End Sub
 
-    Private Sub bbiLegendShowLegendLeft_ItemClick(sender As Object, e As ItemClickEventArgs)
+    Private Sub bbiLegendShowLegendLeft_ItemClick(sender As Object, e As ItemClickEventArgs) Handles bbiLegendShowLegendLeft.ItemClick
         ChartControl1.Legend.AlignmentHorizontal = DevExpress.XtraCharts.LegendAlignmentHorizontal.LeftOutside
         ChartControl1.Legend.AlignmentVertical = DevExpress.XtraCharts.LegendAlignmentVertical.Center
         ChartControl1.Legend.Visible = True
 
     End Sub
 
-    Private Sub bbiLegendShowLegendRight_ItemClick(sender As Object, e As ItemClickEventArgs)
+    Private Sub bbiLegendShowLegendRight_ItemClick(sender As Object, e As ItemClickEventArgs) Handles bbiLegendShowLegendRight.ItemClick
         ChartControl1.Legend.AlignmentHorizontal = DevExpress.XtraCharts.LegendAlignmentHorizontal.RightOutside
         ChartControl1.Legend.AlignmentVertical = DevExpress.XtraCharts.LegendAlignmentVertical.Center
         ChartControl1.Legend.Visible = True
 
     End Sub
 
-    Private Sub bbiLegendShowLegendTop_ItemClick(sender As Object, e As ItemClickEventArgs)
+    Private Sub bbiLegendShowLegendTop_ItemClick(sender As Object, e As ItemClickEventArgs) Handles bbiLegendShowLegendTop.ItemClick
         ChartControl1.Legend.AlignmentHorizontal = DevExpress.XtraCharts.LegendAlignmentHorizontal.Center
         ChartControl1.Legend.AlignmentVertical = DevExpress.XtraCharts.LegendAlignmentVertical.TopOutside
         ChartControl1.Legend.Visible = True
@@ -514,22 +527,22 @@ Public Class frmChartsGallery
     End Sub
 
     'PrimaryVerticalAxis
-    Private Sub bbiAxesPVANone_ItemClick(sender As Object, e As ItemClickEventArgs)
+    Private Sub bbiAxesPVANone_ItemClick(sender As Object, e As ItemClickEventArgs) Handles bbiAxesPVANone.ItemClick
         ' DirectCast throws InvalidCastException when the current view uses a diagram other than
         ' XYDiagram. The same holds for the other axis handlers below.
         DirectCast(ChartControl1.Diagram, XYDiagram).AxisY.Visible = False
     End Sub
 
-    Private Sub bbiAxesPVAShowDefault_ItemClick(sender As Object, e As ItemClickEventArgs)
+    Private Sub bbiAxesPVAShowDefault_ItemClick(sender As Object, e As ItemClickEventArgs) Handles bbiAxesPVAShowDefault.ItemClick
         DirectCast(ChartControl1.Diagram, XYDiagram).AxisY.Visible = True
     End Sub
 
     'PrimaryHorizontalAxis
-    Private Sub bbiAxesPHANone_ItemClick(sender As Object, e As ItemClickEventArgs)
+    Private Sub bbiAxesPHANone_ItemClick(sender As Object, e As ItemClickEventArgs) Handles bbiAxesPHANone.ItemClick
         DirectCast(ChartControl1.Diagram, XYDiagram).AxisX.Visible = False
     End Sub
 
-    Private Sub bbiAxesPHAShowLeftToRight_ItemClick(sender As Object, e As ItemClickEventArgs)
+    Private Sub bbiAxesPHAShowLeftToRight_ItemClick(sender As Object, e As ItemClickEventArgs) Handles bbiAxesPHAShowLeftToRight.ItemClick
         DirectCast(ChartControl1.Diagram, XYDiagram).AxisX.Visible = True
     End Sub
 

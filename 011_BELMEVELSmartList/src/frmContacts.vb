@@ -39,7 +39,7 @@ Public Class frmContacts
     Private Sub LoadData()
         ' The adapter clears the Address table before filling, so calling this again replaces the
         ' rows instead of adding to them.
-        AddressTableAdapter.FillByName(ContactsDataSet.Address, "C")
+        AddressTableAdapter.Fill(ContactsDataSet.Address)
     End Sub
 
     Private Function UseClearType() As Boolean
@@ -65,10 +65,14 @@ Public Class frmContacts
     Private Sub CardView_CustomDrawCardCaption(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Card.CardCaptionCustomDrawEventArgs)
 
     End Sub
+    ''' <summary>
+    ''' Shows the cards of the names that start with the filter.
+    ''' </summary>
     Private Sub BringCardInView(ByVal filter As String)
-
+        AddressTableAdapter.FillByName(ContactsDataSet.Address, filter)
     End Sub
-    Private Sub OutlookDirectoryTagControl1_ItemClick(ByVal sender As Object, ByVal e As OutlookDirectoryTagControl.ClickEventArgs)
+    Private Sub OutlookDirectoryTagControl1_ItemClick(ByVal sender As Object, ByVal e As OutlookDirectoryTagControl.ClickEventArgs) Handles OutlookDirectoryTagControl1.ItemClick
+        BringCardInView(e.Tag)
     End Sub
     Private Sub splitterLeft_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
 
@@ -76,8 +80,8 @@ Public Class frmContacts
     Private Sub cboSearch_ButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs)
 
     End Sub
-    Private Sub cboSearch_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-
+    Private Sub cboSearch_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboSearch.TextChanged
+        BringCardInView(cboSearch.Text)
     End Sub
     Private Sub grd_FocusedViewChanged(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.ViewFocusEventArgs)
     End Sub

@@ -133,12 +133,15 @@ Public Class DatabaseTests
         End Using
     End Sub
     <Fact>
-    Public Sub ContactsWindowShowsTheCardsOfTheCAddresses()
+    Public Sub ContactsWindowShowsTheCardsAndTheLetterTabsNarrowThem()
         Recreate("Address", "Name NVARCHAR(50), City NVARCHAR(50)", "'Cobalt Traders', 'Pune'", "'acme', 'Mumbai'", "'Carlton', 'Goa'")
         Using f As New frmContacts
             f.Show()
             Dim grd = GridOf(f, "grd")
             Assert.IsType(Of DevExpress.XtraGrid.Views.Card.CardView)(grd.MainView)
+            Assert.Equal(3, grd.Rows.Count)
+            Dim tabC = f.Controls.Find("OutlookDirectoryTagControl1", True).Single().Controls(2)
+            GetType(System.Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(tabC, {EventArgs.Empty})
             Assert.Equal(2, grd.Rows.Count)
             Dim basic = grd.MainView
             DirectCast(f.Controls.Find("rgContactsView", True).Single(), DevExpress.XtraEditors.RadioGroup).SelectedIndex = 1

@@ -54,11 +54,13 @@ Public Class SmartListWindowTests
             f.Show()
             Application.DoEvents()
             Dim grid = DirectCast(f.Controls.Find("grd", True).Single(), DevExpress.XtraGrid.GridControl)
-            Assert.Equal("Orion Retail", CStr(grid.Rows(0).Cells("Name Of Ledger").Value))
+            Dim row = grid.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("Name Of Ledger").Value) = "Orion Retail")
+            grid.CurrentCell = row.Cells("Name Of Ledger")
+            Dim count = grid.Rows.Count
             AnsweringYes(Sub() Member(Of DevExpress.XtraBars.BarButtonItem)(f, "bbiDelete").PerformClick())
-            Assert.Equal(0, grid.Rows.Count)
+            Assert.Equal(count - 1, grid.Rows.Count)
         End Using
-        Assert.Equal(0, db.Query(Company, "SELECT ID FROM LEDGER").Rows.Count)
+        Assert.Equal(0, db.Query(Company, "SELECT ID FROM LEDGER WHERE Name = 'Orion Retail'").Rows.Count)
 
         Using r As New frmRestoreData
             r.Show()
@@ -69,6 +71,19 @@ Public Class SmartListWindowTests
         Assert.Equal(id, CInt(back.Rows(0)("ID")))
         Assert.Equal(4, CInt(back.Rows(0)("ParentID")))
         Assert.Equal(0, db.Query(Company, "SELECT ID FROM TRestoreMasterData WHERE Export = 1").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ContactsShowTheAddressesOfTheLedgers()
+        db.ExecuteWith(Company, "INSERT INTO LEDGER (Name) VALUES (@n)", "Kiran Traders")
+        db.ExecuteWith(Company, "INSERT INTO LedgerAddressDetail (LedgerID, Address, City) SELECT ID, @a, @c FROM LEDGER WHERE Name = 'Kiran Traders'", "12 MG Road", "Pune")
+        Using f As New frmContacts
+            f.Show()
+            Dim grid = DirectCast(f.Controls.Find("grd", True).Single(), DevExpress.XtraGrid.GridControl)
+            Dim card = grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) DirectCast(r.DataBoundItem, DataRowView)).Single(Function(r) CStr(r("Name")) = "Kiran Traders")
+            Assert.Equal("12 MG Road", CStr(card("Address")))
+            Assert.Equal("Pune", CStr(card("City")))
+        End Using
     End Sub
 
     <Fact>

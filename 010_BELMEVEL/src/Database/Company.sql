@@ -1316,3 +1316,12 @@ GO
 -- the bridge writes them, else the company's VoucherType list).
 CREATE VIEW vw_BELMEVEL_SalesReportDatewise AS SELECT si.Name AS Stock_Item_Name, CAST(NULL AS nvarchar(255)) AS Stock_Group_Name, v.VoucherDate AS [Date], i.Quantity AS Quantity_Billed, i.Amount, i.Rate, MONTH(v.VoucherDate) AS [Month], YEAR(v.VoucherDate) AS [Year], l.Name AS Ledger_Name, v.VoucherNumber AS Voucher_No, COALESCE(t.Name, vt.Name) AS Voucher_Type_Name FROM InventoryAllocation i JOIN Vouchers v ON v.VouchersID = i.VouchersID LEFT JOIN VoucherTypes t ON t.VoucherTypesID = v.VoucherTypesID LEFT JOIN VoucherType vt ON vt.VoucherType_Id = v.VoucherTypesID LEFT JOIN tblStockItem si ON si.ID = i.StockItemsID LEFT JOIN LEDGER l ON l.ID = v.PartyLedgerID
 GO
+-- Contacts and customers (011 frmContacts, frmCustomersList) read [Address]: the addresses the ledger's
+-- address dialog keeps (013 frmAddress, LedgerAddressDetail: the fields as 013 LedgerAddressDetail names
+-- them), under their ledger's name; Letter is the name's first letter (the A-Z tabs).
+ALTER TABLE LedgerAddressDetail ADD AddressName nvarchar(255) NULL, Address nvarchar(1000) NULL, City nvarchar(100) NULL, PinCode nvarchar(20) NULL, State nvarchar(100) NULL, Country nvarchar(100) NULL, Company nvarchar(255) NULL, ContactPerson nvarchar(255) NULL, JobTitle nvarchar(100) NULL, Department nvarchar(100) NULL, BusinessPhone nvarchar(50) NULL, BusinessPhoneOptional nvarchar(50) NULL, HomePhone nvarchar(50) NULL, HomePhone2 nvarchar(50) NULL, MobileNo nvarchar(50) NULL, Fax nvarchar(50) NULL, EMail nvarchar(100) NULL, Anniversary datetime NULL, Birthday datetime NULL
+GO
+DROP TABLE [Address]
+GO
+CREATE VIEW [Address] AS SELECT d.LedgerAddressDetailID AS ID, l.Name, d.ContactPerson AS Contact_Person, d.JobTitle AS Job_Title, d.Department, d.Company, d.Address, d.Fax, d.City, d.PinCode AS Pin_Code, d.State, d.Country, d.BusinessPhone AS Phone, d.BusinessPhoneOptional AS Phone_2, d.MobileNo AS Mobile_Phone, d.AddressName AS Street, UPPER(SUBSTRING(l.Name, 1, 1)) AS Letter, d.HomePhone AS Home_Phone, d.HomePhone2 AS Home_Phone_2, d.Anniversary, d.Birthday, d.EMail FROM LedgerAddressDetail d JOIN LEDGER l ON l.ID = d.LedgerID
+GO

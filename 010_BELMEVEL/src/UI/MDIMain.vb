@@ -824,6 +824,20 @@ eh:
         f.MdiParent = Me
         f.Show()
     End Sub
+    ''' <summary>View > Smart Charts: 008's chart designer, charting the quantities sold per stock item (011 Sales by Category).</summary>
+    Private WithEvents bbiSmartCharts As New DevExpress.XtraBars.BarButtonItem With {.Caption = "Smart C&harts"}
+    Private Sub bbiSmartCharts_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiSmartCharts.ItemClick
+        Dim f As New BELMEVEL.SmartCharts.frmChartsGallery
+        AddHandler f.GetChartData, Sub(s, chart)
+                                       Dim sales As DataTable = New SalesByProduct().GetData("View")
+                                       If sales Is Nothing Then Exit Sub
+                                       For Each item In sales.Rows.Cast(Of DataRow)().GroupBy(Function(r) r("Stock_Item_Name").ToString())
+                                           chart.Series(0).Points.Add(New DevExpress.XtraCharts.SeriesPoint(item.Key, item.Sum(Function(r) Val(r("Quantity_Billed").ToString()))))
+                                       Next
+                                   End Sub
+        f.MdiParent = Me
+        f.Show()
+    End Sub
 
 
 #End Region
@@ -931,7 +945,7 @@ eh:
         bsiFile.LinksPersistInfo.Clear()
         bsiFile.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiNew, False), L(bbiOpen, False), L(bbiClose, False), L(bbiExit, True)})
         bsiView.LinksPersistInfo.Clear()
-        bsiView.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiGettingStarted, False), L(bbiTaskPane, False), L(bbiTaskPaneHelp, False), L(bbiCalculator, True), L(bbiSmartList, True), L(bbiContacts, False), L(bbiCustomers, False)})
+        bsiView.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiGettingStarted, False), L(bbiTaskPane, False), L(bbiTaskPaneHelp, False), L(bbiCalculator, True), L(bbiSmartList, True), L(bbiSmartCharts, False), L(bbiContacts, False), L(bbiCustomers, False)})
         bsiTools.LinksPersistInfo.Clear()
         bsiTools.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiFeatures, False), L(bbiConfigure, False), L(bbiSecurity, False), L(bbiPreferences, False), L(BarButtonItem1, True), L(bsiServer, True), L(bsiLicensing, False), L(bsiDataSync, True), L(bbiRestore, True), L(bbiPrintLablePrinting, False), L(bbiPayroll, True)})
         BarSubItem6.LinksPersistInfo.Clear()
