@@ -63,8 +63,10 @@ Public Class frmChartsGallery
         Next
         gddChartType.Gallery.Groups.Add(types)
 
-        ' The window that opened the designer fills the chart.
+        ' The window that opened the designer fills the chart, which then shows below the ribbon.
         RaiseEvent GetChartData(Me, ChartControl1)
+        ChartControl1.Dock = DockStyle.Fill
+        ChartControl1.Visible = True
 
 
     End Sub

@@ -10,8 +10,8 @@ Friend Class BarCodeLabelOptions
     Public Property Columns As Integer Implements IParamBarCodeLabels.Columns
     Public Property LabelFormat As String Implements IParamBarCodeLabels.LabelFormat
     Public Property NoOfLabelsPerItem As eNoOfLabelsPerItem Implements IParamBarCodeLabels.NoOfLabelsPerItem
-    Public Property DisplayFields As String = "" Implements IParamBarCodeLabels.DisplayFields
-    Public Property LabelField As String = "" Implements IParamBarCodeLabels.LabelField
+    Public Property DisplayFields As String = "ITEM.Part_No;ITEM.Name" Implements IParamBarCodeLabels.DisplayFields
+    Public Property LabelField As String = "ITEM.Part_No" Implements IParamBarCodeLabels.LabelField
     Public Property LabelCaption As String = "" Implements IParamBarCodeLabels.LabelCaption
     Public Property Attributes As String = "" Implements IParamBarCodeLabels.Attributes
     Public Property ReportLayout As String = "" Implements IParamBarCodeLabels.ReportLayout

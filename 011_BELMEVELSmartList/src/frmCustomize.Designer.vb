@@ -312,7 +312,7 @@ Partial Class frmCustomize
         '
         'grd
         '
-        Me.grd.Location = New System.Drawing.Point(0, 462)
+        Me.grd.Location = New System.Drawing.Point(0, 118)
         Me.grd.MainView = Me.GridView1
         Me.grd.Name = "grd"
         Me.grd.Size = New System.Drawing.Size(774, 126)

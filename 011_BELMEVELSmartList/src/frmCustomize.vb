@@ -32,6 +32,12 @@ Partial Public Class frmCustomize
         FillLabelFormats()
         SetAllDatabases()
 
+        ' The label types offered; choosing one loads its items.
+        For Each labelType As rLabelType In [Enum].GetValues(GetType(rLabelType))
+            cmbLabelType.Items.Add(labelType)
+        Next
+        cmbLabelType.SelectedIndex = 0
+
         ' The handler ignores its arguments. It is called directly to apply the row and column
         ' preset of the first selected format.
         cmbLabelFormat_SelectedIndexChanged(Nothing, Nothing)
@@ -65,6 +71,16 @@ Partial Public Class frmCustomize
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnOK.Click
+        ' The labels of the ticked items (their display fields), as many of each as its Labels
+        ' (one when empty), on a sheet of the chosen columns.
+        Dim labels As New List(Of String)
+        For Each row As DataRow In DsBarcode.View1.Select("IsSelected = True")
+            Dim text = String.Join("  ", DisplayOptions.DisplayFields.Split(";"c).Where(Function(f) f <> "").Select(Function(f) row(GetFieldCaption(f)).ToString()))
+            For n As Integer = 1 To Math.Max(1, CInt(Val(row(colLabels).ToString())))
+                labels.Add(text)
+            Next
+        Next
+        Report = New BarcodeLabelsReport(labels, CInt(numUpDownColumn.Value))
         DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
@@ -147,8 +163,10 @@ Partial Public Class frmCustomize
         ' reload rebuilds it.
         chkAutogenerateBarcode.Checked = False
 
-        ' SetAllDatabases passes FromLoad True, so only the view shape is rebuilt here.
+        ' SetAllDatabases passes FromLoad True, so only the view shape is rebuilt here; GetData
+        ' loads the items of the type.
         SetAllDatabases()
+        GetData()
     End Sub
 
     Private Sub chkAutogenerateBarcode_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAutogenerateBarcode.CheckedChanged
@@ -172,7 +190,7 @@ Partial Public Class frmCustomize
             ' ByItems shares the part-number layout. The ByItems batch and attribute types use the
             ' non-autogenerate builders whatever the box shows.
             Case rLabelType.ByPartNumbers, rLabelType.ByItems
-                SetDatabaseForByPartNumbers(True, True)
+                SetDatabaseForByPartNumbers(True)
             Case rLabelType.ByPartNumberWithBatches
                 If chkAutogenerateBarcode.Checked Then
                     SetDatabaseForByPartNumberWithBatchesWithAutoGenerateBarcode(False)
@@ -213,6 +231,7 @@ Partial Public Class frmCustomize
         BuildView(DsBarcode.View1, sStr)
         Dim sStoreProcedure As String = "dbo.Smart_List_Barcode_GetItems"
         GetStoredProcedure(DsBarcode.Tables("View1"), "View1", sStoreProcedure)
+        grd.DataSource = DsBarcode.View1
 
 
         With GridView1

@@ -25,6 +25,7 @@ Public Class SmartChartsMenuTests
             view.DropDownItems.OfType(Of ToolStripMenuItem)().First(Function(i) i.Text = "Smart C&harts").PerformClick()
             Dim gallery = main.MdiChildren.OfType(Of frmChartsGallery)().Single()
             Dim chart = DirectCast(Field(gallery, "ChartControl1"), ChartControl)
+            Assert.True(chart.Visible)
             Assert.Contains(chart.Series(0).Points, Function(p) CStr(p.Argument) = "Chart Pen" AndAlso p.Values(0) = 7)
 
             Dim types = DirectCast(Field(gallery, "gddChartType"), DevExpress.XtraBars.Ribbon.GalleryDropDown)

@@ -173,6 +173,7 @@ Public Class DatabaseTests
     Public Sub BarcodeLabelsWindowOffersTheSheetFormatsAndPresetsTheFirst()
         Recreate("Uom_Conversion", "Row INT, [Column] INT", "3, 6", "6, 6")
         Recreate("ITEM", "Part_No NVARCHAR(20), Name NVARCHAR(50)")
+        db.Execute(SqlServerFixture.CompanyDatabase, "CREATE PROCEDURE Smart_List_Barcode_GetItems AS SELECT Part_No AS [Part No], Name FROM ITEM")
         Dim t = GetType(SmartListView).Assembly.GetType("BELMEVEL.SmartList.frmCustomize")
         Using f = DirectCast(Activator.CreateInstance(t, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic, Nothing, New Object() {True}, Nothing), System.Windows.Forms.Form)
             f.Show()

@@ -87,6 +87,26 @@ Public Class SmartListWindowTests
     End Sub
 
     <Fact>
+    Public Sub BarcodeLabelsArePrintedForTheTickedItems()
+        db.Execute(Company, "INSERT INTO tblStockItem (Name) VALUES ('Label Pen')", "INSERT INTO tblStockItem (Name) VALUES ('Label Ink')", "INSERT INTO tblStockItem (Name) VALUES ('Label Pad')")
+        Using f As New frmCustomize
+            AddHandler f.FormClosing, Sub(s, e) f.DialogResult = DialogResult.OK
+            f.Show()
+            Application.DoEvents()
+            Dim grid = DirectCast(f.Controls.Find("grd", True).Single(), DevExpress.XtraGrid.GridControl)
+            Dim items = grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) DirectCast(r.DataBoundItem, DataRowView).Row).ToList()
+            For Each row In items.Where(Function(r) CStr(r("Name")) = "Label Pen" OrElse CStr(r("Name")) = "Label Ink")
+                row("IsSelected") = True
+            Next
+            DirectCast(f.Controls.Find("btnOK", True).Single(), Button).PerformClick()
+            Dim labels = f.Report.Bands.Single().Controls.Select(Function(c) c.Text).ToList()
+            Assert.Equal(2, labels.Count)
+            Assert.Contains(labels, Function(t) t.EndsWith("Label Pen"))
+            Assert.Contains(labels, Function(t) t.EndsWith("Label Ink"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SalesByCategoryPivotSumsTheQuantitySoldPerItem()
         db.Execute(Company, "INSERT INTO tblStockItem (Name) VALUES ('Blue Pen')", "INSERT INTO tblStockItem (Name) VALUES ('Red Pen')",
                    "INSERT INTO Vouchers (VoucherTypesID, VoucherNumber, VoucherDate) SELECT VoucherType_Id, 'S-1', '2026-04-12' FROM VoucherType WHERE Name = 'Sales'",

@@ -1325,3 +1325,7 @@ DROP TABLE [Address]
 GO
 CREATE VIEW [Address] AS SELECT d.LedgerAddressDetailID AS ID, l.Name, d.ContactPerson AS Contact_Person, d.JobTitle AS Job_Title, d.Department, d.Company, d.Address, d.Fax, d.City, d.PinCode AS Pin_Code, d.State, d.Country, d.BusinessPhone AS Phone, d.BusinessPhoneOptional AS Phone_2, d.MobileNo AS Mobile_Phone, d.AddressName AS Street, UPPER(SUBSTRING(l.Name, 1, 1)) AS Letter, d.HomePhone AS Home_Phone, d.HomePhone2 AS Home_Phone_2, d.Anniversary, d.Birthday, d.EMail FROM LedgerAddressDetail d JOIN LEDGER l ON l.ID = d.LedgerID
 GO
+-- Barcode labels (011 frmCustomize): the items as the label window's item columns name them
+-- (GetFieldCaption of its display fields ITEM.Part_No, ITEM.Name).
+ALTER PROCEDURE Smart_List_Barcode_GetItems AS SELECT Part_No AS [Part No], Name FROM ITEM
+GO

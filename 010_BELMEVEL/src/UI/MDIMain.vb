@@ -812,7 +812,7 @@ eh:
     End Sub
     Private Sub bbiPrintLablePrinting_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiPrintLablePrinting.ItemClick
         Using f As New frmCustomize
-            f.ShowDialog(Me)
+            If f.ShowDialog(Me) = DialogResult.OK Then f.Report.ShowPreview()
         End Using
     End Sub
     ''' <summary>View > Smart Lists, Contacts, Customers and Tools > Restore Deleted Data: 011's windows, as children of the main window.</summary>

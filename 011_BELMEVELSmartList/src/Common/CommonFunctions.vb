@@ -27,14 +27,24 @@ Namespace Global.BELMEVEL.Common
         Public ReadOnly Property AppConn As AppConnection = New AppConnection
 
         ''' <summary>
-        ''' Gives the table the columns of the query's result (the query's rows are not loaded).
+        ''' Gives the table the columns of the query's result (the query's rows are not loaded); a
+        ''' select list that is no query (the label window's column list) empties the table and
+        ''' keeps its columns.
         ''' </summary>
         Public Sub BuildView(ByVal table As DataTable, ByVal query As Object)
+            Dim shape As New DataTable
             table.Clear()
+            Try
+                Using cn As New SqlConnection(SqlClientConnectionString(GetDatabase())), da As New SqlDataAdapter(query.ToString(), cn)
+                    da.FillSchema(shape, SchemaType.Source)
+                End Using
+            Catch ex As SqlException
+                Exit Sub
+            End Try
             table.Columns.Clear()
-            Using cn As New SqlConnection(SqlClientConnectionString(GetDatabase())), da As New SqlDataAdapter(query.ToString(), cn)
-                da.FillSchema(table, SchemaType.Source)
-            End Using
+            For Each c As DataColumn In shape.Columns
+                table.Columns.Add(c.ColumnName, c.DataType)
+            Next
             For Each c As DataColumn In table.Columns
                 c.ReadOnly = False
                 c.AllowDBNull = True

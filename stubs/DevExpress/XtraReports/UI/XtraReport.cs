@@ -1,7 +1,8 @@
 // Stand-in for DevExpress.XtraReports.UI.XtraReport (DevExpress.XtraReports): a report with
 // bands, styles, page settings, its parameters and PrintingSystem; CreateDocument raises
 // BeforePrint (so the report fills its data) and lays out a page listing the report's name and
-// parameter values, SaveLayout writes the layout (name and parameters) as XML.
+// parameter values, then the labels of its bands (text and borders where they are placed);
+// ShowPreview shows that page. SaveLayout writes the layout (name and parameters) as XML.
 using System.Collections.Generic;
 using System.Drawing;
 using System.Drawing.Printing;
@@ -49,7 +50,25 @@ namespace DevExpress.XtraReports.UI
                 g.DrawString(p.Name + ": " + p.Value, Color.Black, new RectangleF(0, y, 600, 20), BorderSide.None);
                 y += 20;
             }
+            foreach (Band b in Bands)
+            {
+                foreach (XRControl c in b.Controls)
+                    if (c.Visible) g.DrawString(c.Text ?? "", Color.Black, new RectangleF(c.LocationFloat.X, y + c.LocationFloat.Y, c.WidthF, c.HeightF), c.Borders);
+                y += b.Height;
+            }
             printingSystem.SetContent(g, null);
+        }
+
+        /// <summary>Builds the document and shows it in a preview window.</summary>
+        public void ShowPreview()
+        {
+            CreateDocument();
+            using (var f = new System.Windows.Forms.Form { Text = "Preview", WindowState = System.Windows.Forms.FormWindowState.Maximized })
+            using (var preview = new DevExpress.XtraPrinting.Control.PrintControl { Dock = System.Windows.Forms.DockStyle.Fill, PrintingSystem = printingSystem })
+            {
+                f.Controls.Add(preview);
+                f.ShowDialog();
+            }
         }
 
         public void SaveLayout(string fileName)
