@@ -285,7 +285,12 @@ Public Class frmVoucherType
         cmbNoMethod.SelectedItem = "Automatic"
     End Sub
 
+    ''' <summary>Lists the primary voucher types (the kinds a voucher type is of) in the Type list.</summary>
     Private Sub FillStandardTypes()
+        cmbType.DataSource = New DBMisc().GetDataTableSQL("SELECT PkPrimaryID, Primary_VoucherType FROM tblPrimaryVoucherType ORDER BY PkPrimaryID")
+        cmbType.DisplayMember = "Primary_VoucherType"
+        cmbType.ValueMember = "PkPrimaryID"
+        cmbType.SelectedIndex = -1
     End Sub
 
     ''' <summary>
@@ -385,8 +390,14 @@ Public Class frmVoucherType
         txtName.Text = ""
     End Sub
 
+    ''' <summary>Deletes the voucher type on screen with its prefixes, suffixes and restart numbering.</summary>
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
-
+        If ID Is Nothing OrElse Val(ID) <= 0 Then Return
+        Dim db As New DBMisc
+        For Each table As String In New String() {"VoucherPrefix", "VoucherSuffix", "VoucherRestartNumbering"}
+            db.ExecSQLQuery("DELETE FROM " & table & " WHERE VTypeID = @p0", CInt(ID))
+        Next
+        db.ExecSQLQuery("DELETE FROM VoucherType WHERE VoucherType_Id = @p0", CInt(ID))
     End Sub
 
     Private Sub PrintDirect() Implements IDataEntry.PrintDirect
