@@ -41,7 +41,7 @@ Partial Public Class frmCustomerLedger
     End Property
 
     ''' <summary>The LedgerAddressDetail column each address field fills.</summary>
-    Private Shared ReadOnly AddressColumns As String() = {"Company", "ContactPerson", "Address", "City", "State", "PinCode", "Country", "BusinessPhone", "BusinessPhone2", "MobileNo", "Fax", "EMail", "HomePhone", "HomePhone2"}
+    Private Shared ReadOnly AddressColumns As String() = {"Company", "ContactPerson", "Address", "City", "State", "PinCode", "Country", "BusinessPhone", "BusinessPhoneOptional", "MobileNo", "Fax", "EMail", "HomePhone", "HomePhone2"}
 
     Private Sub frmAddress_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FillGroups()

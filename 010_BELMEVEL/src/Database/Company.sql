@@ -1387,7 +1387,7 @@ GO
 ALTER TABLE LEDGER ADD BankDetails nvarchar(100) NULL
 GO
 -- w12: a customer's address (013 frmCustomerLedger; the fields of LedgerAddressDetail).
-ALTER TABLE LedgerAddressDetail ADD Company nvarchar(255) NULL, ContactPerson nvarchar(255) NULL, Address nvarchar(1000) NULL, City nvarchar(100) NULL, State nvarchar(100) NULL, PinCode nvarchar(20) NULL, Country nvarchar(100) NULL, BusinessPhone nvarchar(50) NULL, BusinessPhone2 nvarchar(50) NULL, MobileNo nvarchar(50) NULL, Fax nvarchar(50) NULL, EMail nvarchar(100) NULL, HomePhone nvarchar(50) NULL, HomePhone2 nvarchar(50) NULL
+ALTER TABLE LedgerAddressDetail ADD Company nvarchar(255) NULL, ContactPerson nvarchar(255) NULL, Address nvarchar(1000) NULL, City nvarchar(100) NULL, State nvarchar(100) NULL, PinCode nvarchar(20) NULL, Country nvarchar(100) NULL, BusinessPhone nvarchar(50) NULL, BusinessPhoneOptional nvarchar(50) NULL, MobileNo nvarchar(50) NULL, Fax nvarchar(50) NULL, EMail nvarchar(100) NULL, HomePhone nvarchar(50) NULL, HomePhone2 nvarchar(50) NULL
 GO
 -- w12: the discount (percent) of an item's rate in a price list (013 frmPriceList).
 ALTER TABLE Price_List_Item ADD Discount decimal(18,4) NULL
@@ -1629,7 +1629,7 @@ GO
 -- Contacts and customers (011 frmContacts, frmCustomersList) read [Address]: the addresses the ledger's
 -- address dialog keeps (013 frmAddress, LedgerAddressDetail: the fields as 013 LedgerAddressDetail names
 -- them), under their ledger's name; Letter is the name's first letter (the A-Z tabs).
-ALTER TABLE LedgerAddressDetail ADD AddressName nvarchar(255) NULL, Address nvarchar(1000) NULL, City nvarchar(100) NULL, PinCode nvarchar(20) NULL, State nvarchar(100) NULL, Country nvarchar(100) NULL, Company nvarchar(255) NULL, ContactPerson nvarchar(255) NULL, JobTitle nvarchar(100) NULL, Department nvarchar(100) NULL, BusinessPhone nvarchar(50) NULL, BusinessPhoneOptional nvarchar(50) NULL, HomePhone nvarchar(50) NULL, HomePhone2 nvarchar(50) NULL, MobileNo nvarchar(50) NULL, Fax nvarchar(50) NULL, EMail nvarchar(100) NULL, Anniversary datetime NULL, Birthday datetime NULL
+ALTER TABLE LedgerAddressDetail ADD AddressName nvarchar(255) NULL, JobTitle nvarchar(100) NULL, Department nvarchar(100) NULL, Anniversary datetime NULL, Birthday datetime NULL
 GO
 DROP TABLE [Address]
 GO
