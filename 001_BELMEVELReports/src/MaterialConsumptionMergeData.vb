@@ -63,7 +63,7 @@ Imports Microsoft.VisualBasic
     ''' Returns Nothing, so callers must check the result before use.
     ''' </summary>
     Public Function DoWork() As Collection.MaterialConsumptionSummary.Data
-        Return Nothing
+        Return DataGenerate(DisplayOptions)
     End Function
 
     ''' <summary>
@@ -109,8 +109,11 @@ Imports Microsoft.VisualBasic
     Public Sub WeekDate(ByVal options() As ParamMaterialConsumptionSummary)
     End Sub
 
+    ''' <summary>The data of one set of options (MaterialConsumptionSummaryData's rows).</summary>
     Private Function DataGenerate(ByVal options As ParamMaterialConsumptionSummary) As Collection.MaterialConsumptionSummary.Data
-        Return Nothing
+        Dim data As New Collection.MaterialConsumptionSummary.Data
+        data.Rows = CType(New MaterialConsumptionSummaryData With {.Options = options}.GetData(), Collection.MaterialConsumptionSummary.RowCollection)
+        Return data
     End Function
 
     ''' <summary>

@@ -48,8 +48,13 @@ Public Class MaterialConsumptionSummaryData : Implements IReportData
     End Function
 
     Private Function GetChildRows(ByVal parentID As Integer) As RowCollection
-        Dim rows As RowCollection
+        Dim rows As New RowCollection
+        If parentID = 0 Then rows.Add(mHeading)
+        Return rows
     End Function
+
+    ''' <summary>The stock items' heading row GenerateData builds.</summary>
+    Private mHeading As Row
 
     Private Sub GenerateData()
         Dim iCostCentreID As Integer
@@ -66,6 +71,25 @@ Public Class MaterialConsumptionSummaryData : Implements IReportData
         Dim newCol As ColumnGroup
         Dim col1 As ColumnGroupCollection
 
+        ' One row per stock item the period consumed (sent out, valued at its average cost), with
+        ' its opening, inward and closing values, under one heading row holding their totals (the
+        ' item rows shown only when the options ask for the details).
+        Dim heading As New Row With {.Particulars = "Stock Items", .Expandable = True, .Rows = New RowCollection}
+        heading.Attributes("Name") = heading.Particulars
+        heading.Attributes("Sign") = "S"
+        For Each item As DataRow In ReportsCore.modDeclare.GetStockBalances(DisplayOptions.StartDate, DisplayOptions.EndDate).Rows
+            If CDec(item("OutQuantity")) = 0 Then Continue For
+            row = New Row With {.Particulars = item("Name").ToString(), .OpeningValue = CDec(item("OpeningValue")), .InwardValue = CDec(item("InAmount")),
+                                .Consumption = CDec(item("OutValue")), .ClosingValue = CDec(item("ClosingValue"))}
+            heading.OpeningValue += row.OpeningValue
+            heading.InwardValue += row.InwardValue
+            heading.Consumption += row.Consumption
+            heading.ClosingValue += row.ClosingValue
+            heading.Rows.Add(row)
+        Next
+        ' Without the details (or any item) the heading is a row of its own with the totals.
+        heading.Expandable = DisplayOptions.Detailed AndAlso heading.Rows.Count > 0
+        mHeading = heading
     End Sub
 
     ''' <summary>

@@ -6,9 +6,9 @@ Public NotInheritable Class SQL
     ''' <summary>Joins two conditions, either may hold.</summary>
     Public Const AndOrOr As String = " OR "
 
-    ''' <summary>The text in double quotes, embedded double quotes doubled.</summary>
+    ''' <summary>The text as a string literal of the company database's SQL (in quotes, embedded quotes doubled).</summary>
     Public Shared Function DoubleQ(ByVal text As String) As String
-        Return """" & text.Replace("""", """""") & """"
+        Return "'" & text.Replace("'", "''") & "'"
     End Function
 
     ''' <summary>Names of the primary groups.</summary>

@@ -25,11 +25,21 @@ Partial Class frmMaterialConsumptionSummary
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Me.pnlGridContainer = New System.Windows.Forms.Panel
+        Me.grd = New GridExtensions.MyGridControl
+        Me.grdGT = New GridExtensions.MyGridControl
         Me.SuspendLayout()
         '
         'pnlGridContainer
         '
         Me.pnlGridContainer.Name = "pnlGridContainer"
+        Me.pnlGridContainer.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.pnlGridContainer.Controls.Add(Me.grd)
+        Me.pnlGridContainer.Controls.Add(Me.grdGT)
+        Me.grd.Name = "grd"
+        Me.grd.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.grdGT.Name = "grdGT"
+        Me.grdGT.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.grdGT.Height = 100
         '
         'frmMaterialConsumptionSummary
         '

@@ -23,7 +23,7 @@ Imports Syncfusion.Windows.Forms.Grid
 
     Public Overloads Sub ShowCustomize(ByVal eTab As eTabIndex, Optional ByVal iUserTabIndex As Int32 = 0, Optional ByRef selectControl As Object = Nothing) Implements ICustomizable.ShowCustomize
 
-        Customize()
+        MyBase.ShowCustomize_Base(eTab, iUserTabIndex, DisplayOptions, selectControl)
 
     End Sub
 
@@ -40,24 +40,28 @@ Imports Syncfusion.Windows.Forms.Grid
     End Function
 
     Public Function GetReportTitle() As String Implements IReportForm.GetReportTitle
+        Return "Material Consumption Summary"
     End Function
 
     Public Sub ResizeToFit() Implements IReportForm.ResizeToFit
 
     End Sub
 
-    Public Overloads Sub SetParam(ByVal Options As Object) Implements IReportForm.SetParam
-
+    Public Overrides Sub SetParam(ByVal Options As Object) Implements IReportForm.SetParam
+        DisplayOptions = CType(Options, ParamMaterialConsumptionSummary)
+        materialDataMerge = New MaterialConsumptionMergeData With {.DisplayOptions = DisplayOptions}
+        Text = GetReportTitle()
+        InitializeGrid()
+        ShowGrid()
     End Sub
 
     ''' <summary>
     ''' InitializeGrid must run first, because it lays out grdGT, which FillData then extends row by
     ''' row.
     ''' </summary>
-    Public Overloads Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
+    Public Overrides Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
 
-        InitializeGrid()
-        ShowGrid()
+        SetParam(New ParamMaterialConsumptionSummary With {.Detailed = True})
 
     End Sub
 
@@ -95,9 +99,15 @@ Imports Syncfusion.Windows.Forms.Grid
 
     Private Sub ShowGrid()
 
-        ' RowCount is set on grd, but FillData writes its rows to grdGT.
-        grd.RowCount = materialDataMerge.CreateData.Rows.TotalCount
+        grd.ColCount = 5
+        grd.RowCount = 0
+        grd.ColWidths(1) = 200
+        Dim headings As String() = {"Particulars", "Opening Value", "Inward Value", "Consumption", "Closing Value"}
+        For i As Integer = 0 To headings.Length - 1
+            grd.Alpha(0, i + 1) = headings(i)
+        Next
         Dim level As Int32 = 0
+        materialDataMerge.iRowIndex = 1
 
         ' iRowIndex is passed ByRef, so it is left pointing past the last row written, and a
         ' second fill continues from there.
@@ -117,19 +127,23 @@ Imports Syncfusion.Windows.Forms.Grid
         For Categories As Int32 = 0 To rows.Count - 1
             Categoriesrow = rows(Categories)
 
-            If Categoriesrow.Expandable = False Then Exit Sub
+            ' A stock item's row (not expandable) shows its values under its group.
+            If Categoriesrow.Expandable = False Then
+                grd.RowCount = rowIndex
+                grd.Alpha(rowIndex, nameCol) = Space(2 * level) & Categoriesrow.Particulars
+                Dim values As Decimal() = {Categoriesrow.OpeningValue, Categoriesrow.InwardValue, Categoriesrow.Consumption, Categoriesrow.ClosingValue}
+                For i As Integer = 0 To values.Length - 1
+                    grd.Float(rowIndex, nameCol + 1 + i) = values(i)
+                Next
+                rowIndex = rowIndex + 1
+                Continue For
+            End If
 
             If Categoriesrow.Count > 0 AndAlso rows(Categories).Expandable = True Then
-                grdGT.RowCount = rowIndex
+                grd.RowCount = rowIndex
 
-                indent = CInt(grdGT.Item(rowIndex, nameCol).CellValue)
-
-                If Categoriesrow.Attributes("Sign").ToString() <> "S" Then
-                    indent += 2
-                    grdGT.Item(rowIndex, nameCol).CellValue = indent
-                End If
-
-                grdGT.Item(rowIndex, nameCol).CellValue = Categoriesrow.Attributes("Name").ToString()
+                grd.Item(rowIndex, nameCol).CellValue = Categoriesrow.Attributes("Name").ToString()
+                grd.Float(rowIndex, nameCol + 3) = Categoriesrow.Consumption
                 rowIndex = rowIndex + 1
 
                 level = level + 1

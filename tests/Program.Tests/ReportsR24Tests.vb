@@ -100,8 +100,15 @@ Public Class ReportsR24Tests
     ''' <summary>Presses F12 on the main window and answers the options dialog that opens with answer.</summary>
     Private Shared Sub Customize(ByVal main As Form, ByVal answer As Action(Of Form))
         Dim seen As Boolean
+        Dim failure As String = Nothing
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
+                               Dim box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Modal AndAlso x.GetType().Name = "MessageBoxForm")
+                               If box IsNot Nothing Then
+                                   failure = box.Controls.Cast(Of Control)().Aggregate("", Function(t, c) t & c.Text)
+                                   box.Close()
+                                   Return
+                               End If
                                Dim dlg As Form = Application.OpenForms.OfType(Of BaseDlgReportCustomize)().FirstOrDefault(Function(x) x.Modal)
                                If dlg Is Nothing Then Return
                                t.Stop()
@@ -112,6 +119,7 @@ Public Class ReportsR24Tests
         t.Start()
         Press(main, Keys.F12)
         t.Dispose()
+        Assert.Null(failure)
         Assert.True(seen, "no options dialog")
     End Sub
 
@@ -161,6 +169,17 @@ Public Class ReportsR24Tests
                      Assert.Equal({"RN-1 Gadget B Supplier Beta 2 2 100 200", "Grand Total 2 200"}, Rows(grd, 7, 8, 9, 13, 14, 15, 16))
                      CType(report, IReportForm).SetParam(New ParamSalesPurchaseBillsPending With {.IsSalesPending = True})
                      Assert.Equal({"DN-1 Widget A Customer Alpha 3 3 80 240", "Grand Total 3 240"}, Rows(grd, 7, 8, 9, 13, 14, 15, 16))
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub R34MaterialConsumptionValuesWhatWentOutAtAverageCost()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("MaterialConsumptionSummary")
+                     Dim grd As Syncfusion.Windows.Forms.Grid.GridControl = CType(Field(report, "grd"), Syncfusion.Windows.Forms.Grid.GridControl)
+                     Assert.Equal({"Stock Items 491.57", "Gadget B 188.24", "Widget A 303.33"}, Rows(grd, 1, 4).Select(Function(r) r.Trim()).ToArray())
+                     Customize(main, Sub(dlg) CType(Field(dlg, "chkDetailed"), CheckBox).Checked = False)
+                     Assert.Equal({"Stock Items 491.57"}, Rows(CType(Field(report, "grd"), Syncfusion.Windows.Forms.Grid.GridControl), 1, 4))
                  End Sub)
     End Sub
 End Class

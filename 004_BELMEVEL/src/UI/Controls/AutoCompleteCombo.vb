@@ -223,7 +223,7 @@ Public Class AutoCompleteCombo
         End Get
         Set(ByVal value As String)
             If DataSource IsNot Nothing AndAlso ValueMember <> "" Then
-                SelectedValue = value
+                SelectedValue = If(value, String.Empty)
             Else
                 Text = value
             End If
