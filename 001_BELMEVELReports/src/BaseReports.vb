@@ -271,12 +271,59 @@ Public Class BaseReports
         If gcBase IsNot Nothing AndAlso gcGT IsNot Nothing Then gcGT.LeftColIndex = gcBase.LeftColIndex
     End Sub
 
-    ''' <summary>Shows the print preview of the report's active grid.</summary>
-    Protected Sub Preview()
-        If ActiveGrid Is Nothing Then Return
-        Using dlg As New PrintPreviewDialog
-            dlg.Document = New GridPrintDocument(ActiveGrid, True)
-            dlg.ShowDialog(Me)
+    ''' <summary>Prints the report's active grid to the print preview window (frmPrintPreview), which it returns.</summary>
+    Public Function Preview() As frmPrintPreview
+        If ActiveGrid Is Nothing Then Return Nothing
+        Dim frm As New frmPrintPreview With {.grd = ActiveGrid, .ReportName = Text, .Settings = New PrintPageSettings, .Text = "Print Preview: " & Text}
+        frm.GeneratePreview()
+        frm.Show(Me)
+        Return frm
+    End Function
+
+    ''' <summary>The report as text, a line per shown row of the active grid, the cells apart by tabs.</summary>
+    Public Function GetReportText() As String
+        Dim g As GridControl = ActiveGrid
+        Dim lines As New List(Of String) From {Text}
+        If g IsNot Nothing Then
+            For r As Integer = 0 To g.RowCount
+                If g.Model.Rows(r).Hidden Then Continue For
+                Dim cells As IEnumerable(Of String) = Enumerable.Range(1, g.ColCount).Where(Function(c) g.Model.ColWidths(c) > 0 AndAlso Not g.Cols.Hidden(c)).Select(Function(c) g(r, c).Text)
+                If cells.Any(Function(t) t <> "") Then lines.Add(String.Join(vbTab, cells))
+            Next
+        End If
+        Return String.Join(Environment.NewLine, lines)
+    End Function
+
+    ''' <summary>
+    ''' E-mails the report: the e-mail dialog (DlgEmail) starts with the report's title as subject and
+    ''' its text as body; Send hands what it gives back to the mail component (CSLMail).
+    ''' </summary>
+    Public Sub EMail()
+        Using dlg As New DlgEmail(New MailMessage With {.Subject = Text, .Body = GetReportText()})
+            If dlg.ShowDialog(Me) <> DialogResult.OK Then Return
+            Dim message As MailMessage = dlg.GetMailMessage()
+            If message Is Nothing Then Return
+            Dim mail As New CSLMail.CSLMailClass With {.MailTitle = message.Subject, .MailBody = message.Body,
+                .MailToAddress = message.ToEmail & If(String.IsNullOrEmpty(message.CcEmail), "", "," & message.CcEmail)}
+            mail.Send()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Filters the report: the filter dialog (DlgFilter) gives conditions on the active grid's
+    ''' columns (by heading); the rows that do not meet them are hidden, the others shown.
+    ''' </summary>
+    Public Sub Filter()
+        Dim g As GridControl = ActiveGrid
+        If g Is Nothing Then Return
+        Using dlg As New DlgFilter
+            If dlg.ShowDialog(Me) <> DialogResult.OK Then Return
+            Dim heads As Integer() = Enumerable.Range(1, g.ColCount).ToArray()
+            For r As Integer = 1 To g.RowCount
+                Dim row As Integer = r
+                g.Model.Rows(r).Hidden = Not dlg.Matches(Function(heading) heads.Where(Function(c) String.Equals(g(0, c).Text, heading, StringComparison.OrdinalIgnoreCase)).Select(Function(c) g(row, c).Text).FirstOrDefault())
+            Next
+            g.Refresh()
         End Using
     End Sub
 
@@ -358,6 +405,8 @@ Public Class BaseReports
         Dim menu As New ContextMenu
         menu.MenuItems.Add("&Customize...", Sub(s, e) ShowCustomizeDlg(eTabIndex.Default, 0, Nothing))
         menu.MenuItems.Add("Print Pre&view", Sub(s, e) Preview())
+        menu.MenuItems.Add("&E-mail...", Sub(s, e) EMail())
+        menu.MenuItems.Add("&Filter...", Sub(s, e) Filter())
         menu.MenuItems.Add("&Refresh", Sub(s, e) RefreshReport(Me))
         Return menu
     End Function
@@ -401,6 +450,16 @@ Public Class BaseReports
             Next
         End If
         ResizeCtrl()
+    End Sub
+
+    ''' <summary>Once the window has loaded, its grids without a right-click menu of their own get the report's (CreateContextMenu).</summary>
+    Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+        MyBase.OnLoad(e)
+        Dim grids As GridControl() = GetGrids()
+        If grids Is Nothing Then Return
+        For Each g As GridControl In grids
+            If g IsNot Nothing AndAlso g.ContextMenu Is Nothing AndAlso g.ContextMenuStrip Is Nothing Then g.ContextMenu = CreateContextMenu()
+        Next
     End Sub
 
     ''' <summary>A quantity with the given decimal places followed by its unit symbol, e.g. "12.50 Kg".</summary>

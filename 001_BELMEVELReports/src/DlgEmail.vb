@@ -59,8 +59,19 @@ Imports System.Text.RegularExpressions 'Regular Expression
         Return myMessage
     End Function
 
-    Private Sub BarItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    ''' <summary>Send: closes the dialog with OK when the To address is valid (GetMailMessage gives the message).</summary>
+    Private Sub BarItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BarItem1.Click
+        Dim myValidator As New EmailSyntaxValidator
+        If myValidator.Valid(cboTo.Text, True) Then
+            DialogResult = DialogResult.OK
+        Else
+            ValiedEmailSyntax(cboTo.Text)
+        End If
+    End Sub
 
+    ''' <summary>Cancel: closes the dialog without sending.</summary>
+    Private Sub BarItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BarItem2.Click
+        DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub ValiedEmailSyntax(ByVal value As String)

@@ -222,7 +222,7 @@ Partial Public Class frmStockVouchers : Inherits BaseReports : Implements IRepor
                      +Grd.ColWidths(ECOL.ClosingRate) + Grd.ColWidths(ECOL.ClosingVal)
         grdGtWidth = grdGtWidth + 20
         Grd.Name = "Grd"
-        Grd.ColHidden(ECOL.InOrOut) = True
+        ' InOrOut shares column 3 with Vch_Details, which is shown.
         Grd.ColHidden(ECOL.Vch_Type) = True
         Grd.ColHidden(ECOL.Vch_Abbr) = True
         Grd.ColHidden(ECOL.Vch_No) = True
@@ -627,7 +627,7 @@ Partial Public Class frmStockVouchers : Inherits BaseReports : Implements IRepor
         Return New Boolean() {False, True, True, False}
     End Function
 
-    Public Function GetGrids() As Syncfusion.Windows.Forms.Grid.GridControl()
+    Public Overrides Function GetGrids() As Syncfusion.Windows.Forms.Grid.GridControl()
         Return New GridControl() {Grd.Grid, GrdGt}
     End Function
 

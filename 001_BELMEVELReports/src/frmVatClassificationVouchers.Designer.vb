@@ -25,7 +25,11 @@ Partial Class frmVatClassificationVouchers
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmVatClassificationVouchers))
         Me.pnlGridContainer = New System.Windows.Forms.Panel
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        Me.grd = New GridExtensions.MyGridControl
         Me.grdGT = New GridExtensions.MyGridControl
+        ' The report's code works on the base's main and totals grids (gcBase, gcGT): these two.
+        Me.gcBase = Me.grd
+        Me.gcGT = Me.grdGT
         Me.pnlGridContainer.SuspendLayout()
         Me.grdGT.BeginInit()
         Me.SuspendLayout()
@@ -33,7 +37,10 @@ Partial Class frmVatClassificationVouchers
         'pnlGridContainer
         '
         Me.pnlGridContainer.AllowDrop = True
+        Me.pnlGridContainer.Controls.Add(Me.grd)
         Me.pnlGridContainer.Controls.Add(Me.grdGT)
+        Me.grd.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.grd.Name = "grd"
         Me.pnlGridContainer.Dock = System.Windows.Forms.DockStyle.Fill
         Me.pnlGridContainer.Location = New System.Drawing.Point(0, 0)
         Me.pnlGridContainer.Name = "pnlGridContainer"
@@ -42,10 +49,10 @@ Partial Class frmVatClassificationVouchers
         '
         'grdGT
         '
-        Me.grdGT.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.grdGT.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.grdGT.Location = New System.Drawing.Point(0, 0)
         Me.grdGT.Name = "grdGT"
-        Me.grdGT.Size = New System.Drawing.Size(771, 109)
+        Me.grdGT.Height = 24
         Me.grdGT.TabIndex = 0
         '
         'frmVatClassificationVouchers

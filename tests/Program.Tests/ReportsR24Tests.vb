@@ -105,7 +105,7 @@ Public Class ReportsR24Tests
         AddHandler t.Tick, Sub()
                                Dim box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Modal AndAlso x.GetType().Name = "MessageBoxForm")
                                If box IsNot Nothing Then
-                                   failure = box.Controls.Cast(Of Control)().Aggregate("", Function(t, c) t & c.Text)
+                                   failure = box.Controls.Cast(Of Control)().Aggregate("", Function(acc, c) acc & c.Text)
                                    box.Close()
                                    Return
                                End If
@@ -180,6 +180,57 @@ Public Class ReportsR24Tests
                      Assert.Equal({"Stock Items 491.57", "Gadget B 188.24", "Widget A 303.33"}, Rows(grd, 1, 4).Select(Function(r) r.Trim()).ToArray())
                      Customize(main, Sub(dlg) CType(Field(dlg, "chkDetailed"), CheckBox).Checked = False)
                      Assert.Equal({"Stock Items 491.57"}, Rows(CType(Field(report, "grd"), Syncfusion.Windows.Forms.Grid.GridControl), 1, 4))
+                 End Sub)
+    End Sub
+
+    ''' <summary>Runs act, which opens a modal T, and answers it with answer (which closes it).</summary>
+    Private Shared Sub Answer(Of T As Form)(ByVal act As Action, ByVal answer As Action(Of T))
+        Dim seen As Boolean
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   Dim dlg As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Modal)
+                                   If dlg Is Nothing Then Return
+                                   timer.Stop()
+                                   seen = True
+                                   answer(dlg)
+                               End Sub
+        timer.Start()
+        act()
+        timer.Dispose()
+        Assert.True(seen, "no " & GetType(T).Name)
+    End Sub
+
+    <Fact>
+    Public Sub R44AReportIsFilteredEmailedAndPrintedToPreview()
+        WithMain(Sub(main)
+                     Dim report As BaseReports = CType(Open("StockVouchers"), BaseReports)
+                     Answer(Of DlgFilter)(AddressOf report.Filter, Sub(dlg)
+                                                                      Dim g As Syncfusion.Windows.Forms.Grid.GridControl = CType(Field(dlg, "grd"), Syncfusion.Windows.Forms.Grid.GridControl)
+                                                                      g(1, 4).Text = "Particulars"
+                                                                      g(1, 5).Text = "="
+                                                                      g(1, 6).Text = "Customer Alpha"
+                                                                      Press(dlg, Keys.Control Or Keys.A)
+                                                                  End Sub)
+                     Assert.Equal(3, report.GetReportText().Split({Environment.NewLine}, StringSplitOptions.None).Length)
+                     Assert.StartsWith("10-Dec-2026" & vbTab & "Customer Alpha" & vbTab & "Sales S-1" & vbTab, report.GetReportText().Split({Environment.NewLine}, StringSplitOptions.None)(2))
+                     Assert.DoesNotContain("Supplier Beta", report.GetReportText())
+
+                     Dim outbox As String = CSLMail.CSLMailClass.OutboxFolder
+                     Dim before As Integer = If(IO.Directory.Exists(outbox), IO.Directory.GetFiles(outbox).Length, 0)
+                     Answer(Of DlgEmail)(AddressOf report.EMail, Sub(dlg)
+                                                                    CType(Field(dlg, "cboTo"), Control).Text = "buyer@example.com"
+                                                                    CType(Field(dlg, "BarItem1"), Syncfusion.Windows.Forms.Tools.XPMenus.BarItem).PerformClick()
+                                                                End Sub)
+                     Dim sent As String = IO.File.ReadAllText(IO.Directory.GetFiles(outbox).OrderBy(Function(f) IO.File.GetLastWriteTime(f)).Last())
+                     Assert.Equal(before + 1, IO.Directory.GetFiles(outbox).Length)
+                     Assert.StartsWith("To: buyer@example.com" & Environment.NewLine & "Subject: Stock Vouchers: Gadget B", sent)
+                     Assert.Contains("Customer Alpha" & vbTab & "Sales S-1", sent)
+
+                     Press(main, Keys.Control Or Keys.P)
+                     Dim preview As frmPrintPreview = Application.OpenForms.OfType(Of frmPrintPreview)().Single()
+                     Assert.Same(report.ActiveGrid, preview.grd)
+                     Assert.Equal("Print Preview: Stock Vouchers: Gadget B", preview.Text)
+                     preview.Close()
                  End Sub)
     End Sub
 End Class

@@ -267,6 +267,7 @@ Partial Public Class MDIMain
         Help
         Search
         Customize
+        Print
     End Enum
 
     Private Sub MDIMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
@@ -389,6 +390,10 @@ Partial Public Class MDIMain
         'F12: the active report's options dialog
         kb = New HotKey(Keys.F12, False, False, False, True)
         kb.Tag = Accelerators.Customize
+        Me.RegisterHotKey(kb)
+        'Ctrl+P: the active report's print preview
+        kb = New HotKey(Keys.P, False, True, False, True)
+        kb.Tag = Accelerators.Print
         Me.RegisterHotKey(kb)
     End Sub
 
@@ -645,8 +650,25 @@ eh:
         WindowFactory.ShowAboutBox()
     End Sub
 
+    ''' <summary>Prints the active report to its print preview (Ctrl+P).</summary>
     Private Sub mnuPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        If TypeOf ActiveMdiChild Is BELMEVEL.Reports.BaseReports Then CType(ActiveMdiChild, BELMEVEL.Reports.BaseReports).Preview()
     End Sub
+
+    ''' <summary>Whether the reports' right-click menu is offered (a report turns it off while it shows only totals).</summary>
+    Public Property RightClickAvailable As Boolean = True
+
+    ''' <summary>
+    ''' A report hands the main window its grids: the first one it hands is the grid the report
+    ''' works in (BaseReports.ActiveGrid), which the print preview prints.
+    ''' </summary>
+    Public Sub AddDataGridCustomization(ByVal grid As Syncfusion.Windows.Forms.Grid.GridControl)
+        Dim report As BELMEVEL.Reports.BaseReports = TryCast(grid.FindForm(), BELMEVEL.Reports.BaseReports)
+        If report Is Nothing OrElse reportsWithGrid.Contains(report) Then Return
+        reportsWithGrid.Add(report)
+        report.ActiveGrid = grid
+    End Sub
+    Private ReadOnly reportsWithGrid As New List(Of Form)
 
 #Region "File Menu Item Events"
     Private Sub mnuExit_Click(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiExit.ItemClick
@@ -685,6 +707,8 @@ eh:
                 ShowHomePage(sender, New System.EventArgs)
             Case Accelerators.Customize
                 If TypeOf ActiveMdiChild Is ICustomizable Then CType(ActiveMdiChild, ICustomizable).ShowCustomize(eTabIndex.DISPLAY)
+            Case Accelerators.Print
+                mnuPrint_Click(sender, EventArgs.Empty)
             Case Else
                 ProcessNavigateCommand(accl)
         End Select

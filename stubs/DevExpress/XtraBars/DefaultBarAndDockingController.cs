@@ -4,7 +4,7 @@ using System.ComponentModel;
 
 namespace DevExpress.XtraBars
 {
-    public class DefaultBarAndDockingController : Component
+    public class DefaultBarAndDockingController : Component, ISupportInitialize
     {
         public DefaultBarAndDockingController() { }
         public DefaultBarAndDockingController(IContainer container) : this() { container?.Add(this); }
@@ -12,5 +12,7 @@ namespace DevExpress.XtraBars
         /// <summary>The controller's bar looks.</summary>
         public BarManagerAppearances AppearancesBar { get { return Controller.AppearancesBar; } }
         public DevExpress.Utils.ImageCollectionStreamer ImageStream { get; set; }
+        public void BeginInit() { }
+        public void EndInit() { }
     }
 }
