@@ -161,7 +161,7 @@ Imports Syncfusion.Windows.Forms.Grid
         frmWait.DoStop()
     End Sub
     Public Sub SetParam(Optional ByVal fileName As String = "") Implements BELMEVEL.IReportForm.SetParam
-
+        DisplayOptions = New ParamVatClassificationVouchers
     End Sub
     Public Sub SetParam(ByVal Options As Object) Implements BELMEVEL.IReportForm.SetParam
         DisplayOptions = CType(Options, ParamVatClassificationVouchers)

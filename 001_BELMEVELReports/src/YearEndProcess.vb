@@ -51,21 +51,23 @@ Public Class YearEndProcess
     Public MaximumSteps As Integer
     Public Property SourceConnection() As IDbConnection Implements IYearEndProcess.SourceConnection
         Get
-            Return Nothing
+            Return _sourceConnection
         End Get
         Set(ByVal Value As IDbConnection)
-
+            _sourceConnection = Value
         End Set
     End Property
+    ''' <summary>The new period's company database the balances are written to.</summary>
+    Private _destination As SqlClient.SqlConnection
 
 
     Public Property DestinationConnection() As ADODB.ConnectionClass Implements IYearEndProcess.DestinationConnection
 
         Get
-            Return Nothing
+            Return CType(_destinationConnection, ADODB.ConnectionClass)
         End Get
         Set(ByVal Value As ADODB.ConnectionClass)
-
+            _destinationConnection = Value
         End Set
     End Property
     ''' <summary>
@@ -73,8 +75,26 @@ Public Class YearEndProcess
     ''' call still compiles.
     ''' </summary>
     Public Sub New(ByVal sourceDatabase As String, ByVal destinationDatabase As String)
-
+        _sourceDatabase = sourceDatabase
+        _destinationDatabase = destinationDatabase
+        _sourceConnection = New SqlClient.SqlConnection(SqlClientConnectionString(sourceDatabase))
+        _sourceConnection.Open()
+        _destination = New SqlClient.SqlConnection(SqlClientConnectionString(destinationDatabase))
+        _destination.Open()
+        MaximumSteps = 3
     End Sub
+
+    ''' <summary>The rows sql (values as @p0, @p1, ...) gives on connection cn.</summary>
+    Private Shared Function Query(ByVal cn As IDbConnection, ByVal sql As String, ByVal ParamArray values() As Object) As DataTable
+        Dim dt As New DataTable
+        Using cmd As New SqlClient.SqlCommand(sql, CType(cn, SqlClient.SqlConnection))
+            For i As Integer = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            dt.Load(cmd.ExecuteReader())
+        End Using
+        Return dt
+    End Function
 
 
     Private Sub CreateDatabase(ByVal SourceDBNameSQL As String, ByVal DestinationDBNameSQL As String, ByVal sPath As String)
@@ -141,8 +161,12 @@ Public Class YearEndProcess
 #Region "Update Opening Balances"
 
 
+    ''' <summary>Each stock item of the new period opens with the closing stock of the last (quantity, average rate, value).</summary>
     Public Sub UpdateStockItemOpeningBalances() Implements IYearEndProcess.UpdateStockItemOpeningBalances
-
+        For Each r As DataRow In ReportsCore.modDeclare.GetStockBalances(Date.MinValue, Date.MinValue).Rows
+            Query(_destination, "UPDATE tblStockItem SET Openingbalance = @p0, Openingrate = @p1, Openingvalue = @p2 WHERE Name = @p3", r("ClosingQty"), r("Rate"), r("ClosingValue"), r("Name"))
+        Next
+        RaiseEvent Progress()
     End Sub
 #End Region
 
@@ -150,7 +174,8 @@ Public Class YearEndProcess
 
 #Region "Data Functions"
     Public Sub Dispose() Implements IYearEndProcess.Dispose
-
+        If _sourceConnection IsNot Nothing Then _sourceConnection.Dispose()
+        If _destination IsNot Nothing Then _destination.Dispose()
     End Sub
 
 #End Region
@@ -158,9 +183,11 @@ Public Class YearEndProcess
 #End Region
 
 #Region "Update all Opeing balances"
+    ''' <summary>The new period gets the last one's ledgers and stock items (those it lacks), and their closing balances as its opening balances.</summary>
     Public Sub UpdateAllOpeningBalances() Implements IYearEndProcess.UpdateAllOpeningBalances
-
-
+        UpdateMasterRecords()
+        UpdateLedgerOpeningBalances()
+        UpdateStockItemOpeningBalances()
     End Sub
 #End Region
 
@@ -198,9 +225,13 @@ Public Class YearEndProcess
 #End Region
 
 #Region "Update Ledger Opening Balances"
+    ''' <summary>Each ledger of the new period opens with the closing balance of the last: its opening balance and the lines of the live vouchers (debit positive).</summary>
     Public Sub UpdateLedgerOpeningBalances() Implements IYearEndProcess.UpdateLedgerOpeningBalances
-
-
+        For Each r As DataRow In Query(_sourceConnection, "SELECT l.Name, ISNULL(l.OpeningBalance, 0) + ISNULL((SELECT SUM(CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END) " &
+                                       "FROM AccountingAllocations a INNER JOIN Vouchers v ON v.VouchersID = a.VouchersID WHERE a.LedgerID = l.ID AND v.IsCancelled = 0 AND v.IsOptional = 0), 0) AS Closing FROM LEDGER l").Rows
+            Query(_destination, "UPDATE LEDGER SET OpeningBalance = @p0 WHERE Name = @p1", r("Closing"), r("Name"))
+        Next
+        RaiseEvent Progress()
     End Sub
 #End Region
 
@@ -252,7 +283,9 @@ Public Class YearEndProcess
     End Function
 
     Private Sub UpdateMasterRecords()
-
+        UpdateLedgers()
+        UpdateStockItems()
+        RaiseEvent Progress()
     End Sub
 #End Region
 #Region "Update Closing Balanceof Ledgers"
@@ -293,8 +326,13 @@ Public Class YearEndProcess
     Private Sub UpdateGroups()
 
     End Sub
+    ''' <summary>The ledgers the new period lacks (by name), under the same group.</summary>
     Private Sub UpdateLedgers()
-
+        Dim existing As DataTable = Query(_destination, "SELECT Name FROM LEDGER")
+        For Each r As DataRow In Query(_sourceConnection, "SELECT Name, ParentID FROM LEDGER").Rows
+            If existing.Select().Any(Function(x) x("Name").ToString() = r("Name").ToString()) Then Continue For
+            Query(_destination, "INSERT INTO LEDGER (Name, ParentID) VALUES (@p0, @p1)", r("Name"), r("ParentID"))
+        Next
     End Sub
     Private Sub UpdateVoucherTypes()
 
@@ -304,9 +342,13 @@ Public Class YearEndProcess
 
 #Region "Update stock items"
 
+    ''' <summary>The stock items the new period lacks (by name).</summary>
     Private Sub UpdateStockItems()
-
-
+        Dim existing As DataTable = Query(_destination, "SELECT Name FROM tblStockItem")
+        For Each r As DataRow In Query(_sourceConnection, "SELECT Name, Partnumber, Description FROM tblStockItem").Rows
+            If existing.Select().Any(Function(x) x("Name").ToString() = r("Name").ToString()) Then Continue For
+            Query(_destination, "INSERT INTO tblStockItem (Name, Partnumber, Description) VALUES (@p0, @p1, @p2)", r("Name"), r("Partnumber"), r("Description"))
+        Next
     End Sub
 
 #End Region

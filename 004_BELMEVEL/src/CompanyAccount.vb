@@ -530,7 +530,7 @@ Partial Public Class CompanyAccount
     ''' </summary>
     Friend Sub OpenCompany()
         gCompany.Database = CompanyDatabaseName(m_DatabaseLocation)
-        gCompanyName = If(Name, gCompany.Database)
+        gCompanyName = If(String.IsNullOrEmpty(Name), gCompany.Database, Name)
         If DatabaseConnectionString Is Nothing Then DatabaseConnectionString = "Data Source=" & m_DatabaseLocation
         SQLServerDatabaseConnectionString = SqlClientConnectionString(m_DatabaseLocation)
         Connection()

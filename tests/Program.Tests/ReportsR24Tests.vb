@@ -233,4 +233,64 @@ Public Class ReportsR24Tests
                      preview.Close()
                  End Sub)
     End Sub
+
+    ''' <summary>Answers the modal window open: an input box with StockCo2027 and OK, a message by closing it.</summary>
+    Private Shared Sub AnswerStockCo2027(ByVal sender As Object, ByVal e As EventArgs)
+        Dim dlg As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal)
+        If dlg Is Nothing Then Return
+        Dim box As TextBox = dlg.Controls.OfType(Of TextBox)().FirstOrDefault()
+        If box Is Nothing Then
+            dlg.Close()
+            Return
+        End If
+        box.Text = "StockCo2027"
+        dlg.Controls.OfType(Of Button)().First(Function(b) b.DialogResult = DialogResult.OK).PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub R45YearEndCarriesClosingBalancesIntoTheNextPeriod()
+        db.CreateCompanyDatabase("StockCo2027")
+        WithMain(Sub(main)
+                     Dim timer As New Timer With {.Interval = 100}
+                     AddHandler timer.Tick, AddressOf AnswerStockCo2027
+                     timer.Start()
+                     CType(Field(main, "bbiYearEnd"), DevExpress.XtraBars.BarButtonItem).PerformClick()
+                     timer.Dispose()
+                 End Sub)
+        Assert.Equal("23.0000 43.3333 996.6700", db.Query("StockCo2027", "SELECT Openingbalance, Openingrate, Openingvalue FROM tblStockItem WHERE Name = 'Widget A'").Rows(0).ItemArray.Select(Function(v) CDec(v).ToString("0.0000")).Aggregate(Function(a, b) a & " " & b))
+        Assert.Equal(1760D, CDec(db.Query("StockCo2027", "SELECT OpeningBalance FROM LEDGER WHERE Name = 'Customer Alpha'").Rows(0)(0)))
+    End Sub
+
+    ''' <summary>Each report of R24-R43 the gallery lists opens: no exception leaves it (the program would ask to end), only its own notes show.</summary>
+    <Fact>
+    Public Sub NoInventoryOrStatutoryReportThrowsWhileItOpens()
+        Dim failed As New List(Of String)
+        Dim messages As New List(Of String)
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToArray()
+                                       messages.Add(box.Text)
+                                       box.Close()
+                                   Next
+                               End Sub
+        timer.Start()
+        WithMain(Sub(main)
+                     For Each name As String In {"OrderSummary", "StockQueryReport", "ItemMovementAnalysis", "CategoryAnalysis", "StockVouchers", "ReOrderStatus", "OrderDetails",
+                                                 "SalesPurchaseBillsPending", "MaterialConsumptionSummary", "SerialNumberDetails", "SerialNumberHistory", "MfgJrnlComparision",
+                                                 "MfgOrderComparision", "MfgOrderDetails", "Cst", "ValueAddedTaxReturn", "VatClassificationVouchers", "Annexure1", "Annexure2",
+                                                 "Certificates", "ChallanSummary", "TCS27D", "TCSChallan", "ExciseStockRegister"}
+                         Try
+                             Dim report As Form = Open(name)
+                             Application.DoEvents()
+                             report.Close()
+                         Catch ex As Exception
+                             failed.Add(name & ": " & ex.GetType().Name & " " & ex.Message)
+                         End Try
+                     Next
+                 End Sub)
+        timer.Dispose()
+        Assert.Empty(failed)
+        ' The manufacturing reports' own notes: no layout file (7524.ds) and no order procedure, which nothing writes.
+        Assert.Equal({"WARNING SETUP", "MFG Order Process Details"}, messages)
+    End Sub
 End Class

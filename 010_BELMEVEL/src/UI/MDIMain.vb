@@ -655,6 +655,13 @@ eh:
         If TypeOf ActiveMdiChild Is BELMEVEL.Reports.BaseReports Then CType(ActiveMdiChild, BELMEVEL.Reports.BaseReports).Preview()
     End Sub
 
+    ''' <summary>What carries the caption of the active report: its window (the main window's caption follows it), or the main window when none is open.</summary>
+    Public ReadOnly Property acMain As Control
+        Get
+            Return If(ActiveMdiChild, CType(Me, Control))
+        End Get
+    End Property
+
     ''' <summary>Whether the reports' right-click menu is offered (a report turns it off while it shows only totals).</summary>
     Public Property RightClickAvailable As Boolean = True
 
@@ -875,6 +882,20 @@ eh:
     End Sub
     ''' <summary>View > Smart Lists, Contacts, Customers and Tools > Restore Deleted Data: 011's windows, as children of the main window.</summary>
     Private WithEvents bbiSmartList As New DevExpress.XtraBars.BarButtonItem With {.Caption = "&Smart Lists"}
+    Private WithEvents bbiYearEnd As New DevExpress.XtraBars.BarButtonItem With {.Caption = "&Year-End Process..."}
+
+    ''' <summary>
+    ''' Tools > Year-End Process: carries the open company's closing balances (ledgers, stock items)
+    ''' into the company of the next period named (its database, made with File > New).
+    ''' </summary>
+    Private Sub bbiYearEnd_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiYearEnd.ItemClick
+        Dim destination As String = InputBox("The company of the next period (its database name):", "Year-End Process").Trim()
+        If destination = "" Then Return
+        Using process As New BELMEVEL.Reports.YearEndProcess(GetDatabase(), destination)
+            process.UpdateAllOpeningBalances()
+        End Using
+        MsgBox("The closing balances were carried into " & destination & ".", MsgBoxStyle.Information, "Year-End Process")
+    End Sub
     Private WithEvents bbiContacts As New DevExpress.XtraBars.BarButtonItem With {.Caption = "C&ontacts"}
     Private WithEvents bbiCustomers As New DevExpress.XtraBars.BarButtonItem With {.Caption = "C&ustomers"}
     Private Sub bbiSmartList_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiSmartList.ItemClick, bbiContacts.ItemClick, bbiCustomers.ItemClick, bbiRestore.ItemClick
@@ -993,7 +1014,7 @@ eh:
         bsiView.LinksPersistInfo.Clear()
         bsiView.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiGettingStarted, False), L(bbiTaskPane, False), L(bbiTaskPaneHelp, False), L(bbiCalculator, True), L(bbiSmartList, True), L(bbiContacts, False), L(bbiCustomers, False)})
         bsiTools.LinksPersistInfo.Clear()
-        bsiTools.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiFeatures, False), L(bbiConfigure, False), L(bbiSecurity, False), L(bbiPreferences, False), L(BarButtonItem1, True), L(bsiServer, True), L(bsiLicensing, False), L(bsiDataSync, True), L(bbiRestore, True), L(bbiPrintLablePrinting, False), L(bbiPayroll, True)})
+        bsiTools.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiFeatures, False), L(bbiConfigure, False), L(bbiSecurity, False), L(bbiPreferences, False), L(BarButtonItem1, True), L(bsiServer, True), L(bsiLicensing, False), L(bsiDataSync, True), L(bbiRestore, True), L(bbiPrintLablePrinting, False), L(bbiPayroll, True), L(bbiYearEnd, True)})
         BarSubItem6.LinksPersistInfo.Clear()
         BarSubItem6.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bsiOpenInMultipleWindows, False), L(BarMdiChildrenListItem1, True)})
         bsiHelp.LinksPersistInfo.Clear()
