@@ -309,6 +309,19 @@ Public Class BaseReports
         End Using
     End Sub
 
+    ''' <summary>Writes the confirmation letter of the ledger and period of the report's (day book) options and says where it is.</summary>
+    Public Function GenerateConfirmationLetter() As String
+        Using letter As New ConfirmationLetter With {.Options = Options, .GenerateFile = True}
+            If Not letter.HasData Then
+                MsgBox("The ledger has no entries in the period.", MsgBoxStyle.Information, "Confirmation Letter")
+                Return Nothing
+            End If
+            letter.Generate()
+            MsgBox("The letter is saved as " & letter.GeneratedFileName & ".", MsgBoxStyle.Information, "Confirmation Letter")
+            Return letter.GeneratedFileName
+        End Using
+    End Function
+
     ''' <summary>
     ''' Filters the report: the filter dialog (DlgFilter) gives conditions on the active grid's
     ''' columns (by heading); the rows that do not meet them are hidden, the others shown.
@@ -407,6 +420,7 @@ Public Class BaseReports
         menu.MenuItems.Add("Print Pre&view", Sub(s, e) Preview())
         menu.MenuItems.Add("&E-mail...", Sub(s, e) EMail())
         menu.MenuItems.Add("&Filter...", Sub(s, e) Filter())
+        If TypeOf Options Is ParamDayBook Then menu.MenuItems.Add("Confirmation &Letter", Sub(s, e) GenerateConfirmationLetter())
         menu.MenuItems.Add("&Refresh", Sub(s, e) RefreshReport(Me))
         Return menu
     End Function

@@ -1,4 +1,4 @@
-Imports System.Data.SqlClient
+﻿Imports System.Data.SqlClient
 Imports BELMEVEL.Reports.Inventory
 
 #Region "COLLECTION"
@@ -136,7 +136,15 @@ Public Class BaseWordExport
     ''' argument explicitly.
     ''' </summary>
     Sub New(ByVal fileName As String)
+        If Not String.IsNullOrEmpty(fileName) AndAlso IO.File.Exists(fileName) Then WML = IO.File.ReadAllText(fileName)
     End Sub
+
+    ''' <summary>The WordprocessingML namespace of the letters' markup.</summary>
+    Protected Const WordNamespace As String = "http://schemas.microsoft.com/office/word/2003/wordml"
+    ''' <summary>The body tags («Name» in the text) and what replaces them.</summary>
+    Protected ReadOnly Fields As New Dictionary(Of String, String)
+    ''' <summary>The repeating rows: per row, its tags («Row.Name») and values; the table row holding them is copied once per row.</summary>
+    Protected ReadOnly Rows As New List(Of Dictionary(Of String, String))
 
 #End Region ' "Constructor"
 
@@ -148,6 +156,7 @@ Public Class BaseWordExport
     ''' </summary>
     Public Overridable ReadOnly Property HasData() As Boolean
         Get
+            Return Rows.Count > 0
         End Get
     End Property
 
@@ -158,8 +167,10 @@ Public Class BaseWordExport
     ''' <remarks></remarks>
     Public Property GenerateFile() As Boolean
         Get
+            Return mGenerateFile
         End Get
         Set(ByVal Value As Boolean)
+            mGenerateFile = Value
         End Set
     End Property
 
@@ -169,8 +180,10 @@ Public Class BaseWordExport
     ''' <remarks></remarks>
     Public Overridable Property GeneratedFileName() As String
         Get
+            Return mGeneratedFileName
         End Get
         Set(ByVal Value As String)
+            mGeneratedFileName = Value
         End Set
     End Property
 
@@ -180,13 +193,12 @@ Public Class BaseWordExport
     ''' <remarks></remarks>
     Public Property OpenFileAfterGeneration() As Boolean
         Get
-           
+            Return mOpenFileAfterGeneration
         End Get
         Set(ByVal Value As Boolean)
-            
+            mOpenFileAfterGeneration = Value
         End Set
     End Property
-
 
     ''' <summary>
     ''' Gets or sets the options for generation of the file
@@ -194,10 +206,10 @@ Public Class BaseWordExport
     ''' <remarks></remarks>
     Public Property Options() As Object
         Get
-            
+            Return mOptions
         End Get
         Set(ByVal Value As Object)
-            
+            mOptions = Value
         End Set
     End Property
 
@@ -206,7 +218,7 @@ Public Class BaseWordExport
     ''' </summary>
     Public ReadOnly Property Document() As System.Xml.XmlDocument Implements ILetter.Document
         Get
-          
+            Return WMLDoc
         End Get
     End Property
 
@@ -220,7 +232,17 @@ Public Class BaseWordExport
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub Generate() Implements ILetter.Generate
-
+        WMLDoc = New System.Xml.XmlDocument
+        WMLDoc.LoadXml(WML)
+        NamespaceManager = New System.Xml.XmlNamespaceManager(WMLDoc.NameTable)
+        NamespaceManager.AddNamespace("w", WordNamespace)
+        ProcessRepeatingRows()
+        ReplaceBodyTags()
+        RemoveFieldTags()
+        If GenerateFile Then
+            WMLDoc.Save(GeneratedFileName)
+            If OpenFileAfterGeneration Then Process.Start(GeneratedFileName)
+        End If
     End Sub
 
     ''' <summary>
@@ -228,7 +250,13 @@ Public Class BaseWordExport
     ''' </summary>
     ''' <remarks></remarks>
     Protected Overridable Sub ReplaceBodyTags()
-       
+        Fields("CompanyName") = gCompanyName
+        Fields("Date") = Date.Today.ToString("d MMMM yyyy")
+        For Each t As System.Xml.XmlNode In WMLDoc.SelectNodes("//w:t", NamespaceManager)
+            For Each f As KeyValuePair(Of String, String) In Fields
+                t.InnerText = t.InnerText.Replace("«" & f.Key & "»", f.Value)
+            Next
+        Next
     End Sub
 
     ''' <summary>
@@ -236,7 +264,19 @@ Public Class BaseWordExport
     ''' </summary>
     ''' <remarks></remarks>
     Protected Overridable Sub ProcessRepeatingRows()
-        
+        Dim first As System.Xml.XmlNode = WMLDoc.SelectSingleNode("//w:t[contains(., '«Row.')]", NamespaceManager)
+        If first Is Nothing Then Return
+        Dim template As System.Xml.XmlNode = GetTRNode(first)
+        For Each row As Dictionary(Of String, String) In Rows
+            Dim copy As System.Xml.XmlNode = template.CloneNode(True)
+            For Each t As System.Xml.XmlNode In copy.SelectNodes(".//w:t", NamespaceManager)
+                For Each f As KeyValuePair(Of String, String) In row
+                    t.InnerText = t.InnerText.Replace("«Row." & f.Key & "»", f.Value)
+                Next
+            Next
+            template.ParentNode.InsertBefore(copy, template)
+        Next
+        template.ParentNode.RemoveChild(template)
     End Sub
 
     ''' <summary>
@@ -244,7 +284,10 @@ Public Class BaseWordExport
     ''' </summary>
     ''' <remarks></remarks>
     Protected Function GetTRNode(ByVal node As System.Xml.XmlNode) As System.Xml.XmlNode
-     
+        While node IsNot Nothing AndAlso Not (node.LocalName = "tr" AndAlso node.NamespaceURI = WordNamespace)
+            node = node.ParentNode
+        End While
+        Return node
     End Function
 
     ''' <summary>
@@ -252,7 +295,7 @@ Public Class BaseWordExport
     ''' </summary>
     ''' <remarks></remarks>
     Public Function GetXml(ByVal text As String) As String
-        
+        Return System.Security.SecurityElement.Escape(If(text, ""))
     End Function
 
     ''' <summary>
@@ -260,7 +303,9 @@ Public Class BaseWordExport
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub RemoveFieldTags()
-        
+        For Each t As System.Xml.XmlNode In WMLDoc.SelectNodes("//w:t", NamespaceManager)
+            t.InnerText = System.Text.RegularExpressions.Regex.Replace(t.InnerText, "«[^»]*»", "")
+        Next
     End Sub
 
 #Region " IDisposable Support "
@@ -269,7 +314,7 @@ Public Class BaseWordExport
 
     ' IDisposable
     Protected Overridable Overloads Sub Dispose(ByVal disposing As Boolean)
-        
+        disposedValue = True
     End Sub
 
 
@@ -324,7 +369,19 @@ Public Class ConfirmationLetter
         ' An explicit base call is required because BaseWordExport has no parameterless
         ' constructor.
         MyBase.New(Nothing)
+        WML = LetterMarkup
     End Sub
+
+    ''' <summary>The letter: the company's request that the party confirm its account, the period's entries in a table.</summary>
+    Private Const LetterMarkup As String = "<?xml version=""1.0""?><w:wordDocument xmlns:w=""http://schemas.microsoft.com/office/word/2003/wordml""><w:body>" &
+        "<w:p><w:r><w:t>«CompanyName»</w:t></w:r></w:p><w:p><w:r><w:t>«Date»</w:t></w:r></w:p><w:p><w:r><w:t>To «LedgerName»</w:t></w:r></w:p>" &
+        "<w:p><w:r><w:t>Sub: Confirmation of accounts from «FromDate» to «ToDate»</w:t></w:r></w:p>" &
+        "<w:p><w:r><w:t>Your account in our books shows the entries below and a balance of «Balance». Kindly confirm it, or tell us of any difference.</w:t></w:r></w:p>" &
+        "<w:tbl><w:tr><w:tc><w:p><w:r><w:t>Date</w:t></w:r></w:p></w:tc><w:tc><w:p><w:r><w:t>Particulars</w:t></w:r></w:p></w:tc><w:tc><w:p><w:r><w:t>Vch No.</w:t></w:r></w:p></w:tc>" &
+        "<w:tc><w:p><w:r><w:t>Debit</w:t></w:r></w:p></w:tc><w:tc><w:p><w:r><w:t>Credit</w:t></w:r></w:p></w:tc></w:tr>" &
+        "<w:tr><w:tc><w:p><w:r><w:t>«Row.Date»</w:t></w:r></w:p></w:tc><w:tc><w:p><w:r><w:t>«Row.Particulars»</w:t></w:r></w:p></w:tc><w:tc><w:p><w:r><w:t>«Row.VoucherNo»</w:t></w:r></w:p></w:tc>" &
+        "<w:tc><w:p><w:r><w:t>«Row.Debit»</w:t></w:r></w:p></w:tc><w:tc><w:p><w:r><w:t>«Row.Credit»</w:t></w:r></w:p></w:tc></w:tr></w:tbl>" &
+        "<w:p><w:r><w:t>Yours faithfully, for «CompanyName»</w:t></w:r></w:p></w:body></w:wordDocument>"
 
     ''' <summary>
     ''' Constructor
@@ -341,7 +398,8 @@ Public Class ConfirmationLetter
 
     Public Overrides ReadOnly Property HasData() As Boolean
         Get
-            
+            LoadData()
+            Return data.VoucherRows.Count > 0
         End Get
     End Property
 
@@ -351,10 +409,11 @@ Public Class ConfirmationLetter
     ''' </summary>
     Public Overrides Property GeneratedFileName() As String
         Get
-            
+            If MyBase.GeneratedFileName = "" Then Return IO.Path.Combine(IO.Path.GetTempPath(), "Confirmation Letter - " & LedgerName & ".xml")
+            Return MyBase.GeneratedFileName
         End Get
         Set(ByVal Value As String)
-            
+            MyBase.GeneratedFileName = Value
         End Set
     End Property
 
@@ -362,12 +421,30 @@ Public Class ConfirmationLetter
 
 #Region "Methods"
 
+    ''' <summary>The options' ledger (day book options: LedgerCriteriaID, FromDate to ToDate) and its lines on the period's live vouchers: date, party, number, debit or credit.</summary>
     Private Sub LoadData()
+        param = CType(Options, ParamDayBook)
+        LedgerName = CStr(New DBMisc().ExecuteQueryReturnField("SELECT Name FROM LEDGER WHERE ID = @p0", param.LedgerCriteriaID) & "")
+        data = New Collection.DayBook.VoucherData With {.VoucherRows = New Collection.DayBook.VoucherRowCollection}
+        NetDrAmount = 0D
+        NetCrAmount = 0D
+        For Each r As DataRow In New DBMisc().GetDataTableSQL("SELECT v.VoucherDate, v.VoucherNumber, v.PartyName, a.Amount, a.DeemedPositive FROM AccountingAllocations a INNER JOIN Vouchers v ON v.VouchersID = a.VouchersID " &
+                "WHERE a.LedgerID = @p0 AND v.IsCancelled = 0 AND v.IsOptional = 0 AND v.VoucherDate >= @p1 AND v.VoucherDate <= @p2 ORDER BY v.VoucherDate, v.VouchersID", param.LedgerCriteriaID, CDate(param.FromDate), CDate(param.ToDate)).Rows
+            Dim row As New Collection.DayBook.VoucherRow With {.VoucherDate = CDate(r("VoucherDate")), .VoucherNo = r("VoucherNumber").ToString(), .Particulars = r("PartyName").ToString()}
+            If CBool(r("DeemedPositive")) Then row.AmountDr = CDec(r("Amount")) Else row.AmountCr = CDec(r("Amount"))
+            NetDrAmount += row.AmountDr
+            NetCrAmount += row.AmountCr
+            data.VoucherRows.Add(row)
+        Next
     End Sub
 
     Protected Overrides Sub ReplaceBodyTags()
         ' The base replacement runs first; tags specific to this letter belong after this
         ' call.
+        Fields("LedgerName") = LedgerName
+        Fields("FromDate") = CDate(param.FromDate).ToString("d MMMM yyyy")
+        Fields("ToDate") = CDate(param.ToDate).ToString("d MMMM yyyy")
+        Fields("Balance") = Math.Abs(NetDrAmount - NetCrAmount).ToString("N2") & If(NetDrAmount >= NetCrAmount, " Dr", " Cr")
         MyBase.ReplaceBodyTags()
     End Sub
 
@@ -379,7 +456,13 @@ Public Class ConfirmationLetter
     End Sub
 
     Protected Overrides Sub ProcessRepeatingRows()
-        ' The base processing runs before anything this letter adds here.
+        ' The entries of the period become the letter's rows first.
+        LoadData()
+        Rows.Clear()
+        For Each r As Collection.DayBook.VoucherRow In data.VoucherRows
+            Rows.Add(New Dictionary(Of String, String) From {{"Date", r.VoucherDate.ToString("d-MMM-yyyy")}, {"Particulars", r.Particulars}, {"VoucherNo", r.VoucherNo},
+                                                             {"Debit", If(r.AmountDr = 0, "", r.AmountDr.ToString("N2"))}, {"Credit", If(r.AmountCr = 0, "", r.AmountCr.ToString("N2"))}})
+        Next
         MyBase.ProcessRepeatingRows()
     End Sub
 

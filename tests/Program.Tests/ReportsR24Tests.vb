@@ -293,4 +293,25 @@ Public Class ReportsR24Tests
         ' The manufacturing reports' own notes: no layout file (7524.ds) and no order procedure, which nothing writes.
         Assert.Equal({"WARNING SETUP", "MFG Order Process Details"}, messages)
     End Sub
+
+    <Fact>
+    Public Sub R46TheDayBooksLedgerGetsAConfirmationLetter()
+        WithMain(Sub(main)
+                     Dim report As BaseReports = CType(Open("DayBook"), BaseReports)
+                     report.SetParam(New ParamDayBook With {.FromDate = New Date(2026, 12, 1), .ToDate = New Date(2026, 12, 31), .LedgerCriteriaID = Ids("Customer Alpha")})
+                     report.UpdateReport()
+                     Dim menu As ContextMenu = CType(report.GetGrids()(0).ContextMenu, ContextMenu)
+                     Dim timer As New Timer With {.Interval = 100}
+                     AddHandler timer.Tick, AddressOf AnswerStockCo2027
+                     timer.Start()
+                     menu.MenuItems.Cast(Of MenuItem)().Single(Function(m) m.Text = "Confirmation &Letter").PerformClick()
+                     timer.Dispose()
+                 End Sub)
+        Dim letter As New Xml.XmlDocument
+        letter.Load(IO.Path.Combine(IO.Path.GetTempPath(), "Confirmation Letter - Customer Alpha.xml"))
+        Dim text As String() = letter.GetElementsByTagName("w:t").Cast(Of Xml.XmlNode)().Select(Function(n) n.InnerText).ToArray()
+        Assert.Contains("To Customer Alpha", text)
+        Assert.Contains("Your account in our books shows the entries below and a balance of 1,520.00 Dr. Kindly confirm it, or tell us of any difference.", text)
+        Assert.Equal({"8-Dec-2026", "Customer Alpha", "SO-1", "800.00", "", "10-Dec-2026", "Customer Alpha", "S-1", "720.00", ""}, text.SkipWhile(Function(t) t <> "Credit").Skip(1).Take(10))
+    End Sub
 End Class
