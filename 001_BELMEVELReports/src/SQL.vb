@@ -6,7 +6,7 @@ Public NotInheritable Class SQL
     ''' <summary>Joins two conditions, either may hold.</summary>
     Public Const AndOrOr As String = " OR "
 
-    ''' <summary>The text as a string literal of the company database's SQL (in quotes, embedded quotes doubled).</summary>
+    ''' <summary>The text as a quoted SQL string (T-SQL takes double-quoted text as a name), embedded quotes doubled.</summary>
     Public Shared Function DoubleQ(ByVal text As String) As String
         Return "'" & text.Replace("'", "''") & "'"
     End Function

@@ -19,19 +19,14 @@ Public Class ReportsR1Tests
     End Sub
 
     ''' <summary>
-    ''' ReportCo: Capital 50000 brought in as cash on 20-Dec-2025; in Nov/Dec 2026 rent 3000 and
+    ''' ReportCo (the new company's own groups, and Main Cash under Cash-in-hand): Capital 50000 brought in as cash on 20-Dec-2025; in Nov/Dec 2026 rent 3000 and
     ''' furniture 7000 paid from the bank, Ravi pays 12000 into the bank, sales of 20000 to Ravi,
     ''' 25000 cash to the bank, 4000 cash to Mehta.
     ''' </summary>
     Private Shared Function CreateCompany() As Boolean
         db.CreateCompanyDatabase("ReportCo")
-        db.Execute("ReportCo",
-            "INSERT INTO [Group] (Name, ParentID) VALUES ('Capital Account', 0), ('Current Assets', 0), ('Fixed Assets', 0), ('Sales Accounts', 0), ('Indirect Expenses', 0), ('Current Liabilities', 0)",
-            "INSERT INTO [Group] (Name, ParentID) SELECT 'Cash-in-hand', GroupID FROM [Group] WHERE Name = 'Current Assets'",
-            "INSERT INTO [Group] (Name, ParentID) SELECT 'Bank Accounts', GroupID FROM [Group] WHERE Name = 'Current Assets'",
-            "INSERT INTO [Group] (Name, ParentID) SELECT 'Sundry Debtors', GroupID FROM [Group] WHERE Name = 'Current Assets'",
-            "INSERT INTO [Group] (Name, ParentID) SELECT 'Sundry Creditors', GroupID FROM [Group] WHERE Name = 'Current Liabilities'")
-        For Each l As String() In {({"Cash", "Cash-in-hand"}), ({"State Bank", "Bank Accounts"}), ({"Rent", "Indirect Expenses"}), ({"Sales", "Sales Accounts"}),
+        db.Execute("ReportCo", "INSERT INTO [Group] (Name, ParentID, Nature) SELECT 'Main Cash', GroupID, Nature FROM [Group] WHERE Name = 'Cash-in-hand'")
+        For Each l As String() In {({"Cash", "Main Cash"}), ({"State Bank", "Bank Accounts"}), ({"Rent", "Indirect Expenses"}), ({"Sales", "Sales Accounts"}),
                                    ({"Ravi Traders", "Sundry Debtors"}), ({"Capital", "Capital Account"}), ({"Furniture", "Fixed Assets"}), ({"Mehta Supplies", "Sundry Creditors"})}
             db.ExecuteWith("ReportCo", "INSERT INTO LEDGER (Name, ParentID) SELECT @name, GroupID FROM [Group] WHERE Name = @group", l(0), l(1))
         Next
@@ -121,7 +116,7 @@ Public Class ReportsR1Tests
     End Function
 
     ''' <summary>The text of each row of grid's columns, joined by blanks.</summary>
-    Private Shared Function Rows(ByVal grid As GridExtensions.MyGridControl, ByVal ParamArray cols() As Integer) As String()
+    Private Shared Function Rows(ByVal grid As Syncfusion.Windows.Forms.Grid.GridControl, ByVal ParamArray cols() As Integer) As String()
         Return Enumerable.Range(1, grid.RowCount).Select(Function(r) String.Join(" ", cols.Select(Function(c) grid(r, c).Text))).Where(Function(s) s.Trim() <> "").ToArray()
     End Function
 
@@ -135,6 +130,72 @@ Public Class ReportsR1Tests
                      Customize(main, Sub(dlg) Period(dlg, New Date(2026, 12, 1), New Date(2026, 12, 31)))
                      Assert.Equal(New String() {"C-1 25000", "P-1 10000", "R-1 12000", "J-2 20000"}, Rows(Grid(report, "grd"), 9, 10))
                      Assert.Equal(67000D, Grid(report, "grdGT").Float(0, 11))
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub R2BankReconciliationListsTheBankLedgersLinesOfThePeriod()
+        WithMain(Sub(main)
+                     Dim report As IReportForm = CType(Open("BankReconcilation"), IReportForm)
+                     report.SetParam(New ParamDayBook With {.FromDate = New Date(2026, 12, 1), .ToDate = New Date(2026, 12, 31)})
+                     report.UpdateReport()
+                     Assert.Equal(New String() {"Cash 25000.0000 0", "Rent 0 10000.0000", "Ravi Traders 12000.0000 0"}, Rows(CType(Field(report, "GridControl1"), Syncfusion.Windows.Forms.Grid.GridControl), 2, 7, 8).Select(Function(x) x.Trim()).ToArray())
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub R14ColumnarRegisterHasAColumnPerLedgerWithItsTotal()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("ColumnarRegister")
+                     Customize(main, Sub(dlg) Period(dlg, New Date(2026, 12, 1), New Date(2026, 12, 31)))
+                     Dim grd As GridExtensions.MyGridControl = Grid(report, "grd")
+                     Dim cash As Integer = Enumerable.Range(5, grd.ColCount - 4).Single(Function(c) grd(0, c).Text = "Cash")
+                     Assert.Equal(4, Rows(grd, 3).Length)
+                     Assert.Equal(-25000D, Grid(report, "grdGT").Float(0, cash))
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReportsThatThrewOpenInTheMainWindow()
+        WithMain(Sub(main)
+                     For Each name As String In {"FormReconcilation", "PhysicalStockWorksheet", "JobWorkAnalysis", "LedgersOfFBTcategory"}
+                         Dim report As Form = Open(name)
+                         Application.DoEvents()
+                         Assert.True(report.Visible AndAlso report.MdiParent Is main, name)
+                     Next
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub R6LedgerMonthlySummaryF12ChangesItsLedgerAndPeriod()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("LedgerMonthlySummary")
+                     Customize(main, Sub(dlg)
+                                         Period(dlg, New Date(2026, 11, 1), New Date(2026, 12, 31))
+                                         CType(Field(dlg, "CboLedgerName"), BELMEVEL.UI.Controls.AutoCompleteCombo).ComboValue = "Main Cash"
+                                     End Sub)
+                     Assert.Equal(New String() {"Opening Balance   50000", "November 2026 0 4000 46000", "December 2026 0 25000 21000"}, Rows(Grid(report, "grd"), 1, 2, 3, 4))
+                     Assert.Equal(29000D, Grid(report, "grdGT").Float(0, 3))
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub R9ProfitAndLossListsIncomeAndExpenseGroupsAndTheNettProfit()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("PL")
+                     Customize(main, Sub(dlg) Period(dlg, New Date(2026, 12, 1), New Date(2026, 12, 31)))
+                     Assert.Equal(New String() {"Indirect Expenses 3000", "Rent 3000", "Sales Accounts 20000", "Sales 20000"}, Rows(Grid(report, "grd"), 1, 2).Select(Function(x) x.Trim()).ToArray())
+                     Assert.Equal("Nett Profit 17000", Grid(report, "grdGT")(0, 1).Text & " " & Grid(report, "grdGT").Float(0, 2))
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub R12TrialBalanceF12ChangesTheDateItIsDrawnUpTo()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("TrialBalance")
+                     Assert.Equal(70000D, Grid(report, "grdGT").Float(0, 2))
+                     Customize(main, Sub(dlg) Period(dlg, New Date(2025, 4, 1), New Date(2025, 12, 31)))
+                     Assert.Equal(New String() {"Capital 0 50000", "Cash 50000 0"}, Rows(Grid(report, "grd"), 1, 2, 3))
                  End Sub)
     End Sub
 End Class
