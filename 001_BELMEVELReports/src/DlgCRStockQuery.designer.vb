@@ -51,6 +51,7 @@ Partial Class DlgCRStockQuery
         '
         Me.Helper.SetHelpKeyword(Me.TabControlExt2, "")
         Me.Helper.SetHelpString(Me.TabControlExt2, "")
+        Me.TabControlExt2.Controls.Add(Me.TabPageExt1)
         Me.TabControlExt2.Location = New System.Drawing.Point(0, 0)
         Me.TabControlExt2.Name = "TabControlExt2"
         Me.TabControlExt2.SelectedIndex = 1

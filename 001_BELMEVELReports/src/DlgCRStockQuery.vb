@@ -11,7 +11,7 @@
     End Sub
     Private sWindowID As String
 
-    Public Sub UpdateControls(ByVal prop As Object)
+    Public Overrides Sub UpdateControls(ByVal prop As Object)
         ' prop must be a ParamStockQuery; any other type throws InvalidCastException here, and
         ' Nothing fails at the first member read below.
         Dim param As ParamStockQuery = prop '> 1) Convert Properties object to UserControl's properties type
@@ -43,8 +43,17 @@
 
         End With
     End Sub
-    Public Sub UpdateReportParameters()
-
+    ''' <summary>The item chosen (by name), items of the same group and remarks as ticked.</summary>
+    Public Overrides Sub UpdateReportParameters()
+        If cboStockItem.Text <> "" Then
+            DisplayOptions.cboStockItem = cboStockItem.Text
+            DisplayOptions.StockItemName = cboStockItem.Text
+            DisplayOptions.StockItemID = 0
+        End If
+        DisplayOptions.IsShowItemOfSameGroup = chkShowItemOfSameGroup.Checked
+        DisplayOptions.IsRelatedItemsOfSameGroup = chkShowItemOfSameGroup.Checked
+        DisplayOptions.IsShowRemarks = chkShowRemarks.Checked
+        DisplayOptions.ShowRemarks = chkShowRemarks.Checked
     End Sub
 
     ''' <summary>

@@ -12,29 +12,37 @@
 
 	Public Property StockItemID() As Integer Implements IParamStockQuery.StockItemID
 		Get
+			Return mStockItemID
 		End Get
         Set(ByVal Value As Integer)
+            mStockItemID = Value
         End Set
     End Property
 
 	Public Property StockItemName() As String Implements IParamStockQuery.StockItemName
 		Get
+			Return mStockItemName
 		End Get
         Set(ByVal Value As String)
+            mStockItemName = Value
         End Set
     End Property
 
 	Public Property IsRelatedItemsOfSameGroup() As Boolean Implements IParamStockQuery.IsRelatedItemsOfSameGroup
 		Get
+			Return mIsRelatedItemsOfSameGroup
 		End Get
         Set(ByVal Value As Boolean)
+            mIsRelatedItemsOfSameGroup = Value
         End Set
 	End Property
 
 	Public Property ShowRemarks() As Boolean Implements IParamStockQuery.ShowRemarks
 		Get
+			Return mShowRemarks
 		End Get
         Set(ByVal Value As Boolean)
+            mShowRemarks = Value
         End Set
 	End Property
 
@@ -50,9 +58,9 @@
     Public Property IsShowAliasesOfStockItem As Boolean
     Public Property IsShowItemOfSameGroup As Boolean
     Public Property IsShowRemarks As Boolean
-    Public Property cboAppName As Integer
+    Public Property cboAppName As String
     Public Property cboStkItemName As Object
-    Public Property cboStockItem As Integer
+    Public Property cboStockItem As String
     Public Property chartSetting As Integer
     Public Property dateRangeSetting As Integer
     Public Property gtextFont As Integer

@@ -4,8 +4,8 @@
 ''' " WHERE ac.iDisplayName=..." or " WHERE sti.sDisplayName=..." to the _For queries.
 ''' </summary>
 Public Module SQLAppData
-    Public Const gSQLLoadAccountNames As String = "SELECT ac.iDisplayName FROM LEDGER ac ORDER BY ac.iDisplayName"
-    Public Const gSQL_LoadStockItemNames As String = "SELECT sti.sDisplayName FROM tblStockItem sti ORDER BY sti.sDisplayName"
-    Public Const gSQL_LoadStockItemNames_ForAcc As String = "SELECT DISTINCT sti.sDisplayName FROM AccountingAllocations aa INNER JOIN tblStockItem sti ON sti.ID = aa.StockItemsID INNER JOIN LEDGER ac ON ac.ID = aa.LedgerID"
-    Public Const gSQLLoadAccountNames_ForStkI As String = "SELECT DISTINCT ac.iDisplayName FROM AccountingAllocations aa INNER JOIN tblStockItem sti ON sti.ID = aa.StockItemsID INNER JOIN LEDGER ac ON ac.ID = aa.LedgerID"
+    Public Const gSQLLoadAccountNames As String = "SELECT ac.iDisplayName FROM (SELECT ID, Name AS iDisplayName FROM LEDGER) ac ORDER BY ac.iDisplayName"
+    Public Const gSQL_LoadStockItemNames As String = "SELECT sti.sDisplayName FROM (SELECT ID, Name AS sDisplayName FROM tblStockItem) sti ORDER BY sti.sDisplayName"
+    Public Const gSQL_LoadStockItemNames_ForAcc As String = "SELECT DISTINCT sti.sDisplayName FROM StockVoucherLines aa INNER JOIN (SELECT ID, Name AS sDisplayName FROM tblStockItem) sti ON sti.ID = aa.StockItemsID INNER JOIN (SELECT ID, Name AS iDisplayName FROM LEDGER) ac ON ac.ID = aa.PartyLedgerID"
+    Public Const gSQLLoadAccountNames_ForStkI As String = "SELECT DISTINCT ac.iDisplayName FROM StockVoucherLines aa INNER JOIN (SELECT ID, Name AS sDisplayName FROM tblStockItem) sti ON sti.ID = aa.StockItemsID INNER JOIN (SELECT ID, Name AS iDisplayName FROM LEDGER) ac ON ac.ID = aa.PartyLedgerID"
 End Module

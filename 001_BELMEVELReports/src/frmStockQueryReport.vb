@@ -34,6 +34,7 @@ Partial Public Class frmStockQueryReport
 	Private lCostMethod As Integer
 	Private sSymbol As String
 	Sub New()
+		InitializeComponent()
 	End Sub
 
 	Private Sub frmStockQueryReport_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
@@ -41,11 +42,64 @@ Partial Public Class frmStockQueryReport
 
 	Private Sub frmStockQueryReport_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
 	End Sub
+	''' <summary>The item's query (data): its figures and last purchase and sale, where it lies, the items of its group.</summary>
 	Private Sub FillGrid()
+		Dim lines As New List(Of String())
+		If data IsNot Nothing Then
+			lines.Add({"Stock Item", data.Name})
+			lines.Add({"Part No.", data.PartNo})
+			lines.Add({"Group", data.Group})
+			lines.Add({"Closing Balance", data.ClosingBalance.ToString("N2")})
+			lines.Add({"Rate (Average Cost)", data.Rate.ToString("N2")})
+			lines.Add({"Closing Value", data.ClosingValue.ToString("N2")})
+			For Each line As Collection.StockQuery.IPurchasedSold In {data.LastPurchasedOn, data.LastSoldOn}
+				If line Is Nothing Then Continue For
+				lines.Add({If(line Is data.LastPurchasedOn, "Last Purchased", "Last Sold"), line.VoucherDate.ToString("d-MMM-yyyy") & "  " & line.Ledgername & "  " & line.Quantity.ToString("N2") & " @ " & line.Rate.ToString("N2")})
+			Next
+			lines.Add({"Last Selling Price", data.SellingRate.ToString("N2")})
+			If DisplayOptions.ShowRemarks Then lines.Add({"Remarks", data.Remarks})
+		End If
+		Fill(Grd, {"Particulars", "Details"}, lines)
+		Dim places As New List(Of String())
+		If data IsNot Nothing AndAlso data.GodownBatchDetails IsNot Nothing Then
+			For Each place As Collection.StockQuery.IGodownBatchRow In data.GodownBatchDetails
+				places.Add({place.Godown, place.Quantity.ToString("N2")})
+			Next
+			places.Add({"Total", data.GdBtTotal.ToString("N2")})
+		End If
+		Fill(Grdgdwnbtdet, {"Godown", "Quantity"}, places)
+		FillGridItemofSameGroup()
+	End Sub
+
+	''' <summary>Writes headings and rows (texts) into grid; the first column wide.</summary>
+	Private Shared Sub Fill(ByVal grid As GridExtensions.MyGridControl, ByVal headings As String(), ByVal rows As List(Of String()))
+		grid.ColCount = headings.Length
+		grid.RowCount = rows.Count
+		grid.ColWidths(1) = 200
+		For c As Integer = 2 To headings.Length
+			grid.ColWidths(c) = If(headings.Length = 2, 380, 110)
+		Next
+		For c As Integer = 0 To headings.Length - 1
+			grid(0, c + 1).Text = headings(c)
+		Next
+		For r As Integer = 0 To rows.Count - 1
+			For c As Integer = 0 To rows(r).Length - 1
+				grid(r + 1, c + 1).Text = rows(r)(c)
+			Next
+		Next
 	End Sub
 	Private Sub FillGridGodownBatchDet()
 	End Sub
+	''' <summary>The other items of the group, when the options ask for them.</summary>
 	Private Sub FillGridItemofSameGroup()
+		Dim rows As New List(Of String())
+		If data IsNot Nothing AndAlso data.CategoryDetails IsNot Nothing Then
+			For Each item As Collection.StockQuery.ICategoryRow In data.CategoryDetails
+				rows.Add({item.ItemName, item.Quantity.ToString("N2"), item.Cost.ToString("N2"), item.SalePrice.ToString("N2")})
+			Next
+		End If
+		Fill(GrdItemOfSameGroup, {"Stock Items of Same Group", "Closing Stock", "Cost", "Selling Price"}, rows)
+		GrdItemOfSameGroup.Visible = DisplayOptions.IsRelatedItemsOfSameGroup
 	End Sub
 
 	Private Sub Customize()
@@ -63,18 +117,23 @@ Partial Public Class frmStockQueryReport
 	End Function
 
 	Private Function IReportForm_GetReportTitle() As String Implements Global.BELMEVEL.IReportForm.GetReportTitle
+		Return GetReportTitle()
 	End Function
 
 	Public Overloads Sub SetParam(Optional ByVal fileName As String = "") Implements Global.BELMEVEL.IReportForm.SetParam
+		SetParam(New ParamStockQuery)
 	End Sub
 
 	Public Overloads Sub SetParam(ByVal Options As Object) Implements Global.BELMEVEL.IReportForm.SetParam
+		DisplayOptions = CType(Options, ParamStockQuery)
+		MyBase.Options = Options
 	End Sub
 
 	Public Function GetWindowID() As String Implements Global.BELMEVEL.IWindowID.GetWindowID
 	End Function
 
 	Public Sub RefreshReport(ByVal sender As Object) Implements Global.BELMEVEL.IReport.RefreshReport
+		UpdateReport()
 	End Sub
 	''' <summary>
 	''' Builds the customize dialog for the requested tab and redraws the report only if the user
@@ -118,11 +177,19 @@ Partial Public Class frmStockQueryReport
 
 	Public Sub ResizeToFit() Implements Global.BELMEVEL.IReportForm.ResizeToFit
 	End Sub
+	''' <summary>The item's query as the options ask (the dialog's item; the first by name at the start).</summary>
 	Public Sub UpdateReport() Implements Global.BELMEVEL.IReportForm.UpdateReport
+		data = CType(New StockQueryData With {.Options = DisplayOptions}.GetData(), StockQueryRow)
+		If data IsNot Nothing Then DisplayOptions.cboStockItem = data.Name
+		FillGrid()
+		Text = GetReportTitle()
 	End Sub
 
-	Public Function GetReportTitle() As String
+	''' <summary>The item queried.</summary>
+	Private data As StockQueryRow
 
+	Public Function GetReportTitle() As String
+		Return "Stock Query" & If(data Is Nothing, "", ": " & data.Name)
 	End Function
 
 	Public Function GetDateRange() As String Implements Global.BELMEVEL.IReport.GetDateRange
@@ -133,7 +200,7 @@ Partial Public Class frmStockQueryReport
 	End Function
 
 	Public Function GetGrids() As Syncfusion.Windows.Forms.Grid.GridControl() Implements Global.BELMEVEL.IReport.GetGrids
-
+		Return New Syncfusion.Windows.Forms.Grid.GridControl() {Grd, Grdgdwnbtdet, GrdItemOfSameGroup}
 	End Function
 
 	Protected Overrides Function GetXML() As String

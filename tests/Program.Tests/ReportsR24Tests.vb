@@ -13,9 +13,9 @@ Imports DRADEREL
 ''' </summary>
 <Collection("Company")>
 Public Class ReportsR24Tests
-    Private Shared ReadOnly Setup As New Lazy(Of Boolean)(AddressOf CreateCompany)
-    Private Shared db As CompanyDatabaseFixture
-    Private Shared ReadOnly Ids As New Dictionary(Of String, Integer)
+    Friend Shared ReadOnly Setup As New Lazy(Of Boolean)(AddressOf CreateCompany)
+    Friend Shared db As CompanyDatabaseFixture
+    Friend Shared ReadOnly Ids As New Dictionary(Of String, Integer)
 
     Public Sub New(ByVal fixture As CompanyDatabaseFixture)
         db = fixture
@@ -46,7 +46,7 @@ Public Class ReportsR24Tests
     ''' Saves a voucher of type typeId: the party's line against the stock ledger's line (a debit when
     ''' inward), which holds the item lines: item name, quantity, rate.
     ''' </summary>
-    Private Shared Sub Save(ByVal v As GeneralVoucher, ByVal typeId As Integer, ByVal number As String, ByVal dated As Date, ByVal party As String, ByVal ledger As String, ByVal inward As Boolean, ByVal ParamArray items() As Object)
+    Friend Shared Sub Save(ByVal v As GeneralVoucher, ByVal typeId As Integer, ByVal number As String, ByVal dated As Date, ByVal party As String, ByVal ledger As String, ByVal inward As Boolean, ByVal ParamArray items() As Object)
         v.VoucherTypeID = typeId
         v.VoucherNumber = number
         v.VoucherDate = dated
@@ -65,7 +65,7 @@ Public Class ReportsR24Tests
     End Sub
 
     ''' <summary>Runs act with StockCo open; HomeCo is the company again after.</summary>
-    Private Shared Sub WithCompany(ByVal act As Action)
+    Friend Shared Sub WithCompany(ByVal act As Action)
         Dim companies As New BELMEVEL.CompanyCollection
         companies.OpenCompany("StockCo", True)
         Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
@@ -79,7 +79,7 @@ Public Class ReportsR24Tests
     End Sub
 
     ''' <summary>Opens StockCo with the main window and runs check on it.</summary>
-    Private Shared Sub WithMain(ByVal check As Action(Of BELMEVEL.UI.MDIMain))
+    Friend Shared Sub WithMain(ByVal check As Action(Of BELMEVEL.UI.MDIMain))
         WithCompany(Sub()
                         Dim main As BELMEVEL.UI.MDIMain = BELMEVEL.UI.MDIMain.DefInstance
                         Try
@@ -93,12 +93,12 @@ Public Class ReportsR24Tests
     End Sub
 
     ''' <summary>Opens report name as the reports gallery does (its saved options).</summary>
-    Private Shared Function Open(ByVal name As String) As Form
+    Friend Shared Function Open(ByVal name As String) As Form
         Return CType(New ReportsFactory().ShowReport(name, Nothing), Form)
     End Function
 
     ''' <summary>Presses F12 on the main window and answers the options dialog that opens with answer.</summary>
-    Private Shared Sub Customize(ByVal main As Form, ByVal answer As Action(Of Form))
+    Friend Shared Sub Customize(ByVal main As Form, ByVal answer As Action(Of Form))
         Dim seen As Boolean
         Dim failure As String = Nothing
         Dim t As New Timer With {.Interval = 100}
@@ -124,13 +124,13 @@ Public Class ReportsR24Tests
     End Sub
 
     ''' <summary>Sets the options dialog's period (its date tab).</summary>
-    Private Shared Sub Period(ByVal dlg As Form, ByVal from As Date, ByVal upTo As Date)
+    Friend Shared Sub Period(ByVal dlg As Form, ByVal from As Date, ByVal upTo As Date)
         CType(Field(dlg, "dtpFrom"), DateTimePicker).Value = from
         CType(Field(dlg, "dtpTo"), DateTimePicker).Value = upTo
     End Sub
 
     ''' <summary>The texts of grid's cells in columns cols of each row, those not empty joined by blanks (rows left empty left out).</summary>
-    Private Shared Function Rows(ByVal grid As Syncfusion.Windows.Forms.Grid.GridControl, ByVal ParamArray cols() As Integer) As String()
+    Friend Shared Function Rows(ByVal grid As Syncfusion.Windows.Forms.Grid.GridControl, ByVal ParamArray cols() As Integer) As String()
         Return Enumerable.Range(1, grid.RowCount).Select(Function(r) String.Join(" ", cols.Select(Function(c) grid(r, c).Text).Where(Function(t) t <> ""))).Where(Function(s) s <> "").ToArray()
     End Function
 
@@ -184,7 +184,7 @@ Public Class ReportsR24Tests
     End Sub
 
     ''' <summary>Runs act, which opens a modal T, and answers it with answer (which closes it).</summary>
-    Private Shared Sub Answer(Of T As Form)(ByVal act As Action, ByVal answer As Action(Of T))
+    Friend Shared Sub Answer(Of T As Form)(ByVal act As Action, ByVal answer As Action(Of T))
         Dim seen As Boolean
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()

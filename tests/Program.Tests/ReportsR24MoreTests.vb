@@ -1,0 +1,46 @@
+Imports BELMEVEL
+Imports BELMEVEL.Reports
+Imports Syncfusion.Windows.Forms.Grid
+
+''' <summary>
+''' More of reports R24-R46, over ReportsR24Tests' company (StockCo, its figures worked by hand there):
+''' Widget A closes at 23 (20 + 10 - 4 - 3) at 1300 / 30, Gadget B at 15 (10 + 5 - 2 + 2) at 1600 / 17.
+''' </summary>
+<Collection("Company")>
+Public Class ReportsR24MoreTests
+    Public Sub New(ByVal fixture As CompanyDatabaseFixture)
+        Dim company As New ReportsR24Tests(fixture)
+    End Sub
+
+    Private Shared Function Grid(ByVal report As Form, ByVal name As String) As GridControl
+        Return CType(Field(report, name), GridControl)
+    End Function
+
+    ''' <summary>Opens the report's options dialog from its grid's right-click menu (Customize...) and answers it with answer, then OK.</summary>
+    Private Shared Sub CustomizeFromMenu(ByVal report As Form, ByVal answer As Action(Of Form))
+        Dim menu As ContextMenu = CType(report, BaseReports).GetGrids()(0).ContextMenu
+        ReportsR24Tests.Answer(Of BaseDlgReportCustomize)(Sub() menu.MenuItems.Cast(Of MenuItem)().Single(Function(m) m.Text = "&Customize...").PerformClick(),
+                                                           Sub(dlg)
+                                                               answer(dlg)
+                                                               CType(Field(dlg, "btnOK"), Button).PerformClick()
+                                                           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub R25StockQueryShowsTheItemsClosingStockAndItsOptionsPickAnother()
+        ReportsR24Tests.WithMain(Sub(main)
+                                     Dim report As Form = ReportsR24Tests.Open("StockQueryReport")
+                                     Assert.Equal("Stock Query: Gadget B", report.Text)
+                                     Assert.Equal({"Closing Balance 15.00", "Rate (Average Cost) 94.12", "Closing Value 1,411.76", "Last Purchased 6-Jan-2027  Supplier Beta  2.00 @ 100.00", "Last Sold 10-Dec-2026  Customer Alpha  2.00 @ 200.00"},
+                                                  ReportsR24Tests.Rows(Grid(report, "Grd"), 1, 2).Skip(3).Take(5))
+                                     Assert.Equal({"Opening Balance 10.00", "Main Location 5.00", "Total 15.00"}, ReportsR24Tests.Rows(Grid(report, "Grdgdwnbtdet"), 1, 2))
+                                     CustomizeFromMenu(report, Sub(dlg)
+                                                                   CType(Field(dlg, "cboStockItem"), ComboBox).Text = "Widget A"
+                                                                   CType(Field(dlg, "chkShowItemOfSameGroup"), CheckBox).Checked = True
+                                                               End Sub)
+                                     Assert.Equal("Stock Query: Widget A", report.Text)
+                                     Assert.Equal({"Closing Balance 23.00", "Rate (Average Cost) 43.33", "Closing Value 996.67"}, ReportsR24Tests.Rows(Grid(report, "Grd"), 1, 2).Skip(3).Take(3))
+                                     Assert.Equal({"Gadget B 15.00 94.12 200.00"}, ReportsR24Tests.Rows(Grid(report, "GrdItemOfSameGroup"), 1, 2, 3, 4))
+                                 End Sub)
+    End Sub
+End Class
