@@ -34,12 +34,14 @@ Partial Class frmItemMovementAnalysis
 		Me.pnlGridContainer.Controls.Add(Me.grd)
 		Me.pnlGridContainer.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.pnlGridContainer.Name = "pnlGridContainer"
+		Me.pnlGridContainer.Dock = System.Windows.Forms.DockStyle.Fill
 		'
 		'grd
 		'
 		Me.grd.AllowProportinalColumnSizing = False
 		Me.grd.BackColor = System.Drawing.SystemColors.Window
 		Me.grd.Name = "grd"
+		Me.grd.Dock = System.Windows.Forms.DockStyle.Fill
 		Me.grd.SetConvertToAdobePDF = False
 		Me.grd.SetConvertToExcel = False
 		Me.grd.SetConvertToHTML = False

@@ -139,7 +139,7 @@ Partial Public Class frmItemMovementAnalysis
     End Sub
 
     Private Sub PutHeader(ByVal sInOut As String, ByRef lRow As Integer, ByRef lCol As Integer)
-        grd.Item(lCol, lRow) = sInOut
+        grd.Item(lRow, lCol) = sInOut
     End Sub
 
     ''' <summary>
@@ -150,16 +150,16 @@ Partial Public Class frmItemMovementAnalysis
         With grd.Model
 
             '<summary>Quantity</summary>
-            grd.Item(ECol.Quantity, lRow) = cQty
+            grd.Item(lRow, ECol.Quantity) = cQty
             ' The format is "N" plus a digit count. For example, "N" & 2 gives "N2", which shows
             ' 1234.5 as 1,234.50 where the culture uses those separators.
             grd.CurrentCell.Parent.Format = "N" & Develop.DataAccess.UserProfile.mQtyDecimalPlaces
 
             '<summary>Basic Rate</summary>
-            grd.Item(ECol.BasicRate, lRow) = cBasicRate
+            grd.Item(lRow, ECol.BasicRate) = cBasicRate
 
             ' A zero rate gets the plain "N" format instead of the given decimal places.
-            If grd.Item(ECol.BasicRate, lRow) <> 0 Then
+            If grd.Item(lRow, ECol.BasicRate) <> 0 Then
                 grd.CurrentCell.Parent.Format = "N" & iDecimalPlaces
             Else
                 grd.CurrentCell.Parent.Format = "N"
@@ -167,26 +167,26 @@ Partial Public Class frmItemMovementAnalysis
 
             ' A negative quantity colours the whole Quantity to Value span red, not only the
             ' quantity cell. The amount check below does the same.
-            If CDec(grd.Item(ECol.Quantity, lRow)) < 0 Then
+            If CDec(grd.Item(lRow, ECol.Quantity)) < 0 Then
                 .Ranges(grd.CellRange(lRow, ECol.Quantity, lRow, ECol.Value)).CellProperties.ForeColor = Color.Red
             End If
 
 
             '<summary>Effective Rate</summary>
-            grd.Item(ECol.EffectiveRate, lRow) = cEffRate
+            grd.Item(lRow, ECol.EffectiveRate) = cEffRate
 
-            If grd.Item(ECol.EffectiveRate, lRow) <> 0 Then
+            If grd.Item(lRow, ECol.EffectiveRate) <> 0 Then
                 grd.CurrentCell.Parent.Format = "N" & Develop.DataAccess.UserProfile.mValDecimalPlaces
             Else
                 grd.CurrentCell.Parent.Format = "N"
             End If
 
             '<summary>Amount</summary>
-            grd.Item(ECol.Value, lRow) = cValue
+            grd.Item(lRow, ECol.Value) = cValue
 
             grd.CurrentCell.Parent.Format = "N" & Develop.DataAccess.UserProfile.mValDecimalPlaces
 
-            If CDec(grd.Item(ECol.Value, lRow)) < 0 Then
+            If CDec(grd.Item(lRow, ECol.Value)) < 0 Then
                 .Ranges(grd.CellRange(lRow, ECol.Quantity, lRow, ECol.Value)).CellProperties.ForeColor = Color.Red
             End If
 
@@ -210,6 +210,7 @@ Partial Public Class frmItemMovementAnalysis
 
             ' Place the beginning Tag
             sTagAttributeValue.Append(GetXML(sTag, "", " NAME=" & quote & group.Key & quote, eTagType.OPEN))
+            grd(rowIndex, ECol.Particulars) = group.Key
 
             ' group(0) is passed as the effective rate, group(1) as the basic rate and group(2) as
             ' the amount. Groups with ItemGroup 0 format the basic rate with quantity decimal
@@ -287,11 +288,11 @@ Partial Public Class frmItemMovementAnalysis
 #Region "Interface"
 
     Public Sub RefreshReport(ByVal sender As Object) Implements IReportForm.RefreshReport
-
+        UpdateReport()
     End Sub
 
     Function GetWindowID() As String Implements IWindowID.GetWindowID
-
+        Return "frmROItemMovementAnalysis"
     End Function
 #End Region
 
@@ -307,6 +308,7 @@ Partial Public Class frmItemMovementAnalysis
 #Region "Set Params"
 
     Public Overloads Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
+        SetParam(New ParamItemMovementAnalysis With {.ShowSupplier = True, .ShowBuyer = True, .ShowTransInward = True, .ShowTransOutward = True, .ShowQty = True, .ShowRate = True, .ShowValue = True})
     End Sub
 
     Public Overloads Sub SetParam(ByVal Options As Object) Implements IReportForm.SetParam
@@ -314,19 +316,55 @@ Partial Public Class frmItemMovementAnalysis
         ' Throws InvalidCastException if Options is not a ParamItemMovementAnalysis. Passing
         ' Nothing sets DisplayOptions to Nothing.
         DisplayOptions = CType(Options, ParamItemMovementAnalysis)
+        MyBase.Options = Options
 
     End Sub
 
     Public Sub ResizeToFit() Implements IReportForm.ResizeToFit
     End Sub
 
+    ''' <summary>
+    ''' The item's movement (ItemMovementAnalysisData): inward from each supplier and by production,
+    ''' outward to each buyer and by consumption, as the options show them, each part with its total.
+    ''' </summary>
     Public Sub UpdateReport() Implements IReportForm.UpdateReport
+        data = CType(New ItemMovementAnalysisData With {.Options = DisplayOptions}.GetData(), Collection.ItemMovementAnalysis.Data)
+        PrepareGridHeader()
+        ' The header gives the widths in characters; the grid takes pixels.
+        For c As Integer = ECol.COL1 To ECol.Value
+            grd.ColWidths(c) *= 8
+        Next
+        Dim row As Integer = 1
+        Dim parts As New List(Of Object()) From {
+            New Object() {"Movement Inward", "Suppliers", data.Suppliers, DisplayOptions.ShowSupplier}, New Object() {"", "Production", data.Production, DisplayOptions.ShowTransInward},
+            New Object() {"Movement Outward", "Buyers", data.Buyers, DisplayOptions.ShowBuyer}, New Object() {"", "Consumption", data.Consumption, DisplayOptions.ShowTransOutward}}
+        For Each part As Object() In parts
+            Dim rows As RowCollection = CType(part(2), RowCollection)
+            If Not CBool(part(3)) OrElse rows.Count = 0 Then Continue For
+            grd.RowCount = row + rows.Count + 1
+            grd(row, ECol.COL1) = CStr(part(0))
+            grd(row, ECol.Particulars) = CStr(part(1))
+            row += 1
+            FillXmlSupplierBuyerTransfer(CStr(part(1)), row, rows, CStr(part(1)))
+            GrandQuantity = rows.Cast(Of IRow)().Sum(Function(r) r.Quantity)
+            GrandValue = rows.Cast(Of IRow)().Sum(Function(r) r.Value)
+            GrandRate = If(GrandQuantity = 0, 0D, Math.Round(GrandValue / GrandQuantity, 2))
+            grd(row - 1 - rows.Count, ECol.Quantity) = GrandQuantity
+            grd(row - 1 - rows.Count, ECol.Value) = GrandValue
+            grd(row - 1 - rows.Count, ECol.EffectiveRate) = GrandRate
+        Next
+        grd.RowCount = row - 1
+        lStartRow = 1
+        PutBorders()
+        Text = GetReportTitle()
     End Sub
 
     Public Function GetReportTitle() As String Implements IReportForm.GetReportTitle
+        Return "Item Movement Analysis: " & data.StockItemName
     End Function
 
     Public Function GetDateRange() As String Implements IReportForm.GetDateRange
+        Return DisplayOptions.GetDateRange()
     End Function
 
     Public Function GetGridMergeOrder() As Boolean() Implements IReportForm.GetGridMergeOrder
@@ -334,7 +372,7 @@ Partial Public Class frmItemMovementAnalysis
     End Function
 
     Public Function GetGrids() As Syncfusion.Windows.Forms.Grid.GridControl() Implements IReportForm.GetGrids
-
+        Return New Syncfusion.Windows.Forms.Grid.GridControl() {grd}
     End Function
 
 #End Region

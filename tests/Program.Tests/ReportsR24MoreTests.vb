@@ -43,4 +43,17 @@ Public Class ReportsR24MoreTests
                                      Assert.Equal({"Gadget B 15.00 94.12 200.00"}, ReportsR24Tests.Rows(Grid(report, "GrdItemOfSameGroup"), 1, 2, 3, 4))
                                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub R27ItemMovementListsSuppliersAndBuyersAndF12SetsThePeriod()
+        ReportsR24Tests.WithMain(Sub(main)
+                                     Dim report As Form = ReportsR24Tests.Open("ItemMovementAnalysis")
+                                     Assert.Equal("Item Movement Analysis: Gadget B", report.Text)
+                                     Assert.Equal({"Movement Inward Suppliers 7.00 100 700.00", "Supplier Beta 7.00 100 100 700.00", "Movement Outward Buyers 2.00 200 400.00", "Customer Alpha 2.00 200 200 400.00"},
+                                                  ReportsR24Tests.Rows(Grid(report, "grd"), 1, 2, 3, 4, 5, 6))
+                                     ReportsR24Tests.Customize(main, Sub(dlg) ReportsR24Tests.Period(dlg, New Date(2026, 12, 1), New Date(2026, 12, 31)))
+                                     Assert.Equal({"Movement Inward Suppliers 5.00 100 500.00", "Supplier Beta 5.00 100 100 500.00", "Movement Outward Buyers 2.00 200 400.00", "Customer Alpha 2.00 200 200 400.00"},
+                                                  ReportsR24Tests.Rows(Grid(report, "grd"), 1, 2, 3, 4, 5, 6))
+                                 End Sub)
+    End Sub
 End Class
