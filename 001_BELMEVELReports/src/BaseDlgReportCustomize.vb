@@ -172,6 +172,7 @@ Public Class BaseDlgReportCustomize
     ''' <summary>The dialog offers no period (date) options.</summary>
     Protected Sub DisablePeriodOptions()
         bDateTab = False
+        BaseTabControl.TabPages.Remove(TabPageDate)
     End Sub
 
     Public Sub New(ByVal bFontTab As Boolean, ByVal bChartTab As Boolean, ByVal bDateTab As Boolean, Optional ByVal eTab As eTabIndex = eTabIndex.DateTab, Optional ByVal iUserTabIndex As Integer = 0, Optional ByVal selectControl As Object = Nothing, Optional ByVal bShowAppearanceOfName As Boolean = False)

@@ -8,11 +8,13 @@ Public NotInheritable Class Session
 
     ''' <summary>
     ''' Opens the options dialog made for the type of options (the dialog whose constructor takes
-    ''' them first) on the given tab, over owner; on OK the dialog writes its values back into options.
+    ''' them first) on the given tab, over owner; on OK the dialog writes its values back into options
+    ''' and the reports showing them are refreshed.
     ''' </summary>
     Public Shared Sub CustomizeReportOptions(ByVal owner As Form, ByVal options As Object, ByVal eTab As eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing)
         If options Is Nothing Then Return
-        For Each t As Type In GetType(Session).Assembly.GetTypes()
+        ' The options' own dialog (ParamX: DlgCRX) first, when there is one.
+        For Each t As Type In GetType(Session).Assembly.GetTypes().OrderByDescending(Function(x) x.Name.Equals("DlgCR" & options.GetType().Name.Replace("Param", ""), StringComparison.OrdinalIgnoreCase))
             If Not GetType(Form).IsAssignableFrom(t) OrElse t.IsAbstract Then Continue For
             For Each ctor As Reflection.ConstructorInfo In t.GetConstructors()
                 Dim ps As Reflection.ParameterInfo() = ctor.GetParameters()
@@ -31,6 +33,11 @@ Public NotInheritable Class Session
                 Using dlg As Form = CType(ctor.Invoke(args), Form)
                     If dlg.ShowDialog(owner) = DialogResult.OK AndAlso TypeOf dlg Is IReportCustomizeDialog Then
                         CType(dlg, IReportCustomizeDialog).UpdateReportParameters()
+                        ' The options changed: the report windows showing them are built again.
+                        If TypeOf options Is ReportOptionsBase Then CType(options, ReportOptionsBase).IsDirty = True
+                        For Each report As IReportForm In Application.OpenForms.OfType(Of BaseReports)().Where(Function(f) f.Options Is options).ToArray()
+                            report.RefreshReport(report)
+                        Next
                     End If
                 End Using
                 Return

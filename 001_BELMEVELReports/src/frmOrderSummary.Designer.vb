@@ -33,6 +33,9 @@ Partial Class frmOrderSummary
         Me.pnlGridContainer.Controls.Add(Me.grd)
         Me.pnlGridContainer.Controls.Add(Me.grdGT)
         Me.pnlGridContainer.Location = New System.Drawing.Point(8, 16)
+        Me.pnlGridContainer.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.grd.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.grdGT.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.pnlGridContainer.Name = "pnlGridContainer"
         Me.pnlGridContainer.Size = New System.Drawing.Size(712, 528)
         Me.pnlGridContainer.TabIndex = 0

@@ -95,6 +95,7 @@ Partial Public Class frmOrderSummary
         'Processing Dialog arguments depending on what source the Dialog has been called from
         DisplayOptions.Source = Me.Source
         DisplayOptions.SetReportParameter()
+        MyBase.Options = DisplayOptions
         SetFormCustomizations(Me, Options)
     End Sub
     ''' <summary>
@@ -167,8 +168,53 @@ Partial Public Class frmOrderSummary
     Private Sub Customize()
         Me.MenuItem = True
         Me.ReportTitle = GetReportTitle()
-
+        Text = ReportTitle
+        SetGridStyle()
+        OpQuantityTotal = 0 : OpValueTotal = 0 : InQuantityTotal = 0 : InValueTotal = 0 : OuQuantityTotal = 0 : OuValueTotal = 0
+        grd.RowCount = 0
+        FillRows(GetOrderRows(), 0)
+        grdGT.ColCount = grd.ColCount
+        grdGT.RowCount = 0
+        For c As Integer = 1 To grd.ColCount
+            grdGT.ColWidths(c) = grd.ColWidths(c)
+            grdGT.Cols.Hidden(c) = grd.Cols.Hidden(c)
+        Next
+        grdGT(0, lStartCol).Text = "Grand Total"
+        grdGT(0, lStartCol + 1).Text = InQuantityTotal.ToString("N2")
+        grdGT(0, lStartCol + 3).Text = InValueTotal.ToString("N2")
+        grdGT(0, lStartCol + 4).Text = OuQuantityTotal.ToString("N2")
+        grdGT(0, lStartCol + 6).Text = OuValueTotal.ToString("N2")
+        DisplayOptions.IsDirty = False
     End Sub
+
+    ''' <summary>
+    ''' Each stock item with orders still pending as at the options' end date: what the purchase
+    ''' orders will bring in (Inward) and the sales orders will take out (Outward), each quantity
+    ''' valued at the orders' rates (modDeclare.GetOrderLines).
+    ''' </summary>
+    Private Function GetOrderRows() As Collection.StockSummary.RowCollection
+        Dim rows As New Collection.StockSummary.RowCollection
+        Dim lines As DataRow() = ReportsCore.modDeclare.GetOrderLines(DisplayOptions.EndDate).Select("Pending > 0", "ItemName")
+        For Each item As IGrouping(Of Integer, DataRow) In lines.GroupBy(Function(l) CInt(l("StockItemsID")))
+            Dim row As New Collection.StockSummary.Row With {.ID = item.Key, .StockItemID = item.Key, .Name = item.First()("ItemName").ToString(), .Cols = New Collection.StockSummary.ColGroupCollection}
+            row.Inward = OrderColumn("Purchase Orders Pending", item.Where(Function(l) CInt(l("Kind")) = 12))
+            row.Outward = OrderColumn("Sales Orders Pending", item.Where(Function(l) CInt(l("Kind")) = 21))
+            rows.Add(row)
+        Next
+        Return rows
+    End Function
+
+    ''' <summary>The pending quantity of the order lines, its value at their rates and the rate that gives.</summary>
+    Private Shared Function OrderColumn(ByVal heading As String, ByVal lines As IEnumerable(Of DataRow)) As Collection.StockSummary.Column
+        Dim column As New Collection.StockSummary.Column With {.Heading = heading, .Quantity = lines.Sum(Function(l) CDec(l("Pending"))), .Value = lines.Sum(Function(l) CDec(l("Pending")) * CDec(l("Rate")))}
+        If column.Quantity <> 0 Then column.Rate = Math.Round(column.Value / column.Quantity, 2)
+        Return column
+    End Function
+
+    ''' <summary>Whether the options show a figure (a setting not given shows it).</summary>
+    Private Shared Function Shown(ByVal setting As Object) As Boolean
+        Return setting Is Nothing OrElse Val(setting.Value) <> 0
+    End Function
 #End Region
 
 
@@ -189,14 +235,24 @@ Partial Public Class frmOrderSummary
 #Region " Sub PrepareGridHeader "
 
     Private Sub PrepareGridHeader()
-
+        grd.ColCount = lStartCol + 6
+        grd(0, lStartCol).Text = "Particulars"
+        grd.ColWidths(lStartCol) = 200
+        Dim col As Integer = lStartCol + 1
+        PutHeader("Purchase Orders", 0, col)
+        PutHeader("Sales Orders", 0, col)
     End Sub
 #End Region
 
 #Region " Sub PutHeader "
     Private Sub PutHeader(ByVal sInOut As String, ByVal lRow As Integer, ByRef lCol As Integer, Optional ByVal bShowConsumption As Boolean = False)
-
-
+        Dim figures As New List(Of Object()) From {New Object() {"Qty", DisplayOptions.DetQty}, New Object() {"Rate", DisplayOptions.DetRates}, New Object() {"Value", DisplayOptions.DetValue}}
+        For Each figure As Object() In figures
+            grd(lRow, lCol).Text = sInOut & " " & CStr(figure(0))
+            grd.ColWidths(lCol) = 130
+            grd.Cols.Hidden(lCol) = Not Shown(figure(1))
+            lCol += 1
+        Next
     End Sub
 #End Region
 
@@ -216,7 +272,10 @@ Partial Public Class frmOrderSummary
 
     'Column SHould NOT be nothing. The case of Row being nothing is provided for
     Private Sub FillColumn(ByRef rowIndex As Integer, ByRef col As Integer, ByRef column As Collection.StockSummary.Column, ByVal row As Collection.StockSummary.Row, ByVal FormatStyle As GridExtensions.Formatting, Optional ByVal bShowConsumption As Boolean = False)
-
+        For Each figure As Decimal In {column.Quantity, column.Rate, column.Value}
+            If figure <> 0 Then grd(rowIndex, col).Text = figure.ToString("N2")
+            col += 1
+        Next
     End Sub
 
 #End Region
@@ -226,7 +285,19 @@ Partial Public Class frmOrderSummary
     'This sub actually transfers data from the collection to the actual grid 
     ' Depending on the display option, data is filled in 
     Private Sub FillRows(ByRef rows As Collection.StockSummary.RowCollection, ByRef level As Integer, Optional ByVal startRow As Integer = -1)
-
+        For Each row As Collection.StockSummary.Row In rows
+            grd.RowCount += 1
+            Dim rowIndex As Integer = grd.RowCount
+            CType(grd.Model, GridControlModel).Rows(rowIndex).Tag = row
+            grd(rowIndex, lStartCol).Text = Space(level * 2) & row.Name
+            Dim col As Integer = lStartCol + 1
+            FillColumn(rowIndex, col, row.Inward, row, Nothing)
+            FillColumn(rowIndex, col, row.Outward, row, Nothing)
+            InQuantityTotal += row.Inward.Quantity
+            InValueTotal += row.Inward.Value
+            OuQuantityTotal += row.Outward.Quantity
+            OuValueTotal += row.Outward.Value
+        Next
     End Sub
 #End Region
 

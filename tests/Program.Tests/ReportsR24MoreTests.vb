@@ -56,4 +56,13 @@ Public Class ReportsR24MoreTests
                                                   ReportsR24Tests.Rows(Grid(report, "grd"), 1, 2, 3, 4, 5, 6))
                                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub R24OrderSummaryListsWhatOrdersStillBringInAndTakeOut()
+        ReportsR24Tests.WithMain(Sub(main)
+                                     Dim report As Form = ReportsR24Tests.Open("OrderSummary")
+                                     Assert.Equal({"Gadget B 6.00 100.00 600.00", "Widget A 10.00 80.00 800.00"}, ReportsR24Tests.Rows(Grid(report, "grd"), 1, 2, 3, 4, 5, 6, 7))
+                                     Assert.Equal("Grand Total 6.00 600.00 10.00 800.00", String.Join(" ", Enumerable.Range(1, 7).Select(Function(c) Grid(report, "grdGT")(0, c).Text).Where(Function(t) t <> "")))
+                                 End Sub)
+    End Sub
 End Class
