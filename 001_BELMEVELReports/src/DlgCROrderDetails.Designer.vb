@@ -34,9 +34,13 @@ Partial Class DlgCROrderDetails
         Me.TabPageExt1 = New Syncfusion.Windows.Forms.Tools.TabPageAdv()
         Me.dtpTo = New System.Windows.Forms.DateTimePicker
         Me.dtpTo.Name = "dtpTo"
+        Me.dtpTo.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        Me.dtpTo.SetBounds(160, 32, 128, 21)
         Me.TabPageExt1.Controls.Add(Me.dtpTo)
         Me.dtpFrom = New System.Windows.Forms.DateTimePicker
         Me.dtpFrom.Name = "dtpFrom"
+        Me.dtpFrom.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        Me.dtpFrom.SetBounds(24, 32, 128, 21)
         Me.TabPageExt1.Controls.Add(Me.dtpFrom)
         Me.cboLedgerName = New BELMEVEL.UI.Controls.AutoCompleteCombo()
         Me.cboStockItem = New BELMEVEL.UI.Controls.AutoCompleteCombo()
@@ -62,7 +66,7 @@ Partial Class DlgCROrderDetails
         Me.TabControlExt2.Location = New System.Drawing.Point(8, 184)
         Me.TabControlExt2.Name = "TabControlExt2"
         Me.TabControlExt2.PropertiesDialogBox = True
-        Me.TabControlExt2.Size = New System.Drawing.Size(304, 208)
+        Me.TabControlExt2.Size = New System.Drawing.Size(304, 240)
         Me.TabControlExt2.TabCornerBorderSkinPainter = Nothing
         Me.TabControlExt2.TabIndex = 5
         Me.TabControlExt2.TabListButtonToolTip = Nothing

@@ -85,7 +85,21 @@ Imports BELMEVEL.SmartList.SmartAsst
         Return Me.sWindowID
     End Function
 
+    ''' <summary>Shows the options' period (from the first date when none is set), item, ledger and the parts they tick.</summary>
     Public Sub UpdateControls(ByVal prop As Object) Implements IReportCustomizeDialog.UpdateControls
+        DisplayOptions = CType(prop, ParamOrderDetails)
+        With DisplayOptions
+            dtpFrom.Value = If(.DateFrom > dtpFrom.MinDate, .DateFrom, dtpFrom.MinDate)
+            If .DateTo > dtpTo.MinDate Then dtpTo.Value = .DateTo
+            chkDetailedView.Checked = .bDetailed
+            chkBatchLocationDetails.Checked = .bOrderWiseBatchLocation
+            chkGoodsRecdButOrdNotSent.Checked = .bUnMatchedGoodsRcd
+            chkGoodDelButOrdNotRcd.Checked = .bUnMatchedGoodsDel
+            chkClearedPurOrders.Checked = .bclearedPO
+            chkOutStandingPurOrders.Checked = .boutstandingPO
+            chkClearedSalesOrders.Checked = .bclearedSO
+            chkOutStandingSalesOrder.Checked = .boutstandingSO
+        End With
 
     End Sub
 
@@ -98,9 +112,9 @@ Imports BELMEVEL.SmartList.SmartAsst
 
         Me.DisplayOptions.DateTo = Convert.ToDateTime(Me.dtpTo.Value)
 
-        Me.DisplayOptions.strStockItemName = cboStockItem.SelectedText
+        Me.DisplayOptions.strStockItemName = If(cboStockItem.SelectedIndex > 0, cboStockItem.Text, "")
 
-        Me.DisplayOptions.strLedgerName = cboLedgerName.SelectedText
+        Me.DisplayOptions.strLedgerName = If(cboLedgerName.SelectedIndex > 0, cboLedgerName.Text, "")
 
         Me.DisplayOptions.bDetailed = Convert.ToBoolean(Me.chkDetailedView.Checked)
 

@@ -31,6 +31,7 @@ Public NotInheritable Class Session
                     End Select
                 Next
                 Using dlg As Form = CType(ctor.Invoke(args), Form)
+                    If TypeOf dlg Is IReportCustomizeDialog Then CType(dlg, IReportCustomizeDialog).UpdateControls(options)
                     If dlg.ShowDialog(owner) = DialogResult.OK AndAlso TypeOf dlg Is IReportCustomizeDialog Then
                         CType(dlg, IReportCustomizeDialog).UpdateReportParameters()
                         ' The options changed: the report windows showing them are built again.

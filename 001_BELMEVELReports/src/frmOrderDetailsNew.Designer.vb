@@ -33,6 +33,8 @@ Partial Class frmOrderDetails
         '
         Me.pnlGridContainer.Controls.Add(Me.grd)
         Me.pnlGridContainer.Location = New System.Drawing.Point(16, 40)
+        Me.pnlGridContainer.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.grd.Dock = System.Windows.Forms.DockStyle.Fill
         Me.pnlGridContainer.Name = "pnlGridContainer"
         Me.pnlGridContainer.Size = New System.Drawing.Size(712, 528)
         Me.pnlGridContainer.TabIndex = 0

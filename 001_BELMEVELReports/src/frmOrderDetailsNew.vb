@@ -80,8 +80,16 @@ Public Class frmOrderDetails
 
     End Sub
 
+    ''' <summary>The grid's columns: their headings and widths (the batch and godown columns only when the options ask for them).</summary>
     Private Sub SetColumnWidths()
-
+        grd.ColCount = ECol.DueOn
+        Dim headings As String() = {"", "Stock Item", "Batch", "Godown", "Overdue Days", "Date", "Order No.", "Party", "Voucher", "Quantity", "", "Ordered Qty", "Balance Qty", "Rate", "Value", "Due On"}
+        For c As Integer = ECol.Col1 To ECol.DueOn
+            grd(0, c).Text = headings(c - 1)
+            grd.ColWidths(c) = If(c = ECol.Col1 OrElse c = ECol.ChildSymbol, 20, If(c = ECol.Col2, 240, If(c = ECol.PartyName, 140, 85)))
+        Next
+        grd.Cols.Hidden(ECol.Batch) = Not DisplayOptions.bOrderWiseBatchLocation
+        grd.Cols.Hidden(ECol.GodownName) = Not DisplayOptions.bOrderWiseBatchLocation
     End Sub
 
 #End Region
@@ -93,17 +101,61 @@ Public Class frmOrderDetails
 
         Call SetColumnWidths()
         Call Customize()
+        Text = ReportTitle
+        grd.RowCount = 0
+        ' The sales orders' parts, then the purchase orders', each as the options tick it.
+        For Each sales As Boolean In {True, False}
+            DisplayOptions.IsSalesOrder = sales
+            Dim data As VoucherData = CType(New OrderDetailsData With {.Options = DisplayOptions}.GetData(), VoucherData)
+            Dim kind As String = If(sales, "Sales", "Purchase")
+            FillRows(data.Outstanding, If(sales, DisplayOptions.boutstandingSO, DisplayOptions.boutstandingPO), "Outstanding " & kind & " Orders")
+            FillRows(data.Cleared, If(sales, DisplayOptions.bclearedSO, DisplayOptions.bclearedPO), "Cleared " & kind & " Orders")
+            FillRows(data.Goods, If(sales, DisplayOptions.bUnMatchedGoodsDel, DisplayOptions.bUnMatchedGoodsRcd), If(sales, "Goods Delivered but Order not Received", "Goods Received but Order not Sent"))
+        Next
+        DisplayOptions.IsDirty = False
     End Sub
 
+    ''' <summary>A part of the report (when its option is ticked and it has rows): its heading, each order line (with what met it when detailed), its total.</summary>
     Private Sub FillRows(ByRef rows As Collection.OrderDetails.VoucherRowCollection, ByVal DisplyOptionsFlag As Boolean, ByVal sDisplayOptionsString As String)
-
-
+        If Not DisplyOptionsFlag OrElse rows.Count = 0 Then Return
+        grd.RowCount += 1
+        grd(grd.RowCount, ECol.Col2).Text = sDisplayOptionsString
+        For Each row As VoucherRow In rows
+            grd.RowCount += 1
+            Dim r As Integer = grd.RowCount
+            grd(r, ECol.Col2).Text = row.StockItemName
+            If row.OverDue > 0 Then grd(r, ECol.NoOfDueDays).Text = row.OverDue.ToString()
+            grd(r, ECol.VchrDate).Text = row.VoucherDate.ToString("d-MMM-yyyy")
+            grd(r, ECol.OrderNo).Text = row.OrderNo
+            grd(r, ECol.PartyName).Text = row.PartyName
+            grd(r, ECol.OrdQty).Text = row.OrderQty.ToString("N2")
+            grd(r, ECol.BalanceQty).Text = row.BalancedQty.ToString("N2")
+            grd(r, ECol.Rate).Text = row.Rate.ToString("N2")
+            grd(r, ECol.Value).Text = row.Amount.ToString("N2")
+            grd(r, ECol.DueOn).Text = row.DueOn.ToString("d-MMM-yyyy")
+            If DisplayOptions.bDetailed AndAlso row.DetailRows IsNot Nothing Then FillDetailRows(r, row.DetailRows)
+        Next
+        DisplayTotal(grd.RowCount + 1, "", CInt(rows.Cast(Of IVoucherRow)().Sum(Function(x) x.OrderQty)), rows.Cast(Of IVoucherRow)().Sum(Function(x) x.BalancedQty), rows.Cast(Of IVoucherRow)().Sum(Function(x) x.Amount), 2)
     End Sub
+
+    ''' <summary>The vouchers that met the order line at rowIndex, each on a row below it; rowIndex moves to the last.</summary>
     Public Sub FillDetailRows(ByRef rowIndex As Integer, ByVal Detailrows As Collection.OrderDetails.DetailRowCollection)
-
+        For Each d As IDetailRow In Detailrows
+            grd.RowCount += 1
+            rowIndex = grd.RowCount
+            grd(rowIndex, ECol.VchrDate).Text = d.VoucherDate.ToString("d-MMM-yyyy")
+            grd(rowIndex, ECol.ChildVchrNo).Text = d.Abbr & " " & d.VoucherNo
+            grd(rowIndex, ECol.ChildQty).Text = d.Quantity.ToString("N2")
+        Next
     End Sub
-    Private Sub DisplayTotal(ByVal lEndRow As Integer, ByVal sSymbol As String, ByVal totOrdQty As Integer, ByVal totBalQty As Decimal, ByVal totValue As Decimal, ByVal decimalplaces As Integer)
 
+    ''' <summary>The part's total on row lEndRow: ordered and balance quantities and the balance's value.</summary>
+    Private Sub DisplayTotal(ByVal lEndRow As Integer, ByVal sSymbol As String, ByVal totOrdQty As Integer, ByVal totBalQty As Decimal, ByVal totValue As Decimal, ByVal decimalplaces As Integer)
+        grd.RowCount = lEndRow
+        grd(lEndRow, ECol.Col2).Text = "Total"
+        grd(lEndRow, ECol.OrdQty).Text = totOrdQty.ToString("N" & decimalplaces) & sSymbol
+        grd(lEndRow, ECol.BalanceQty).Text = totBalQty.ToString("N" & decimalplaces)
+        grd(lEndRow, ECol.Value).Text = totValue.ToString("N" & decimalplaces)
     End Sub
 
 #Region "  Events Handling to handle changes to the Report "
@@ -202,7 +254,7 @@ Public Class frmOrderDetails
 
         SetFormIcon(Me, "getdatasource")
 
-        DisplayOptions = New ParamOrderDetails()
+        DisplayOptions = New ParamOrderDetails() With {.boutstandingSO = True, .boutstandingPO = True, .bDetailed = True}
         Me.DeliveredNotPosted = False
         Me.PickBom = False
         'Processing Dialog arguments depending on what source the Dialog has been called 
@@ -210,6 +262,7 @@ Public Class frmOrderDetails
         DisplayOptions.Source = Me.Source
 
         DisplayOptions.SetReportParameter()
+        MyBase.Options = DisplayOptions
         SetFormCustomizations(Me, Options)
     End Sub
 

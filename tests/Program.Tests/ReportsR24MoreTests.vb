@@ -65,4 +65,19 @@ Public Class ReportsR24MoreTests
                                      Assert.Equal("Grand Total 6.00 600.00 10.00 800.00", String.Join(" ", Enumerable.Range(1, 7).Select(Function(c) Grid(report, "grdGT")(0, c).Text).Where(Function(t) t <> "")))
                                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub R32OrderDetailsListsOrdersStillPendingAndF12PicksTheParts()
+        ReportsR24Tests.WithMain(Sub(main)
+                                     Dim report As Form = ReportsR24Tests.Open("OrderDetails")
+                                     Dim cols As Integer() = {2, 6, 7, 8, 12, 13, 14, 15}
+                                     Assert.Equal({"Outstanding Sales Orders", "Widget A 8-Dec-2026 SO-1 Customer Alpha 10.00 10.00 80.00 800.00", "Total 10.00 10.00 800.00",
+                                                   "Outstanding Purchase Orders", "Gadget B 3-Dec-2026 PO-1 Supplier Beta 6.00 6.00 100.00 600.00", "Total 6.00 6.00 600.00"}, ReportsR24Tests.Rows(Grid(report, "grd"), cols))
+                                     ReportsR24Tests.Customize(main, Sub(dlg)
+                                                                         CType(Field(dlg, "dtpTo"), DateTimePicker).Value = New Date(2026, 12, 31)
+                                                                         CType(Field(dlg, "chkOutStandingPurOrders"), CheckBox).Checked = False
+                                                                     End Sub)
+                                     Assert.Equal({"Outstanding Sales Orders", "Widget A 8-Dec-2026 SO-1 Customer Alpha 10.00 10.00 80.00 800.00", "Total 10.00 10.00 800.00"}, ReportsR24Tests.Rows(Grid(report, "grd"), cols))
+                                 End Sub)
+    End Sub
 End Class
