@@ -848,18 +848,18 @@ End Class
     Private m_objEntity As AccountGroup
 
     Public Sub New(ByVal bLoadAllData As Boolean)
-        MyBase.New(Nothing, Nothing)
+        MyBase.New("Group", "GroupID", bLoadAllData)
         ' The template entity created here is the one GetXML serializes.
         Me.m_objEntity = New AccountGroup(Me)
     End Sub
 
     Public Sub New()
-        MyBase.New(Nothing, Nothing)
+        MyBase.New("Group", "GroupID")
         Me.m_objEntity = New AccountGroup(Me)
     End Sub
 
     Public Sub New(ByVal sFilter As String)
-        MyBase.New(Nothing, Nothing)
+        MyBase.New("Group", "GroupID", sFilter)
     End Sub
 
 

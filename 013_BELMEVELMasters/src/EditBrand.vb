@@ -13,7 +13,7 @@ Public Class EditBrand
 
     End Sub
     Public Function Save() As Boolean Implements IEditMasters.Save
-        Return True
+        Return SaveRows(dt, "tblBrand", "ID")
     End Function
     Public Function Title() As String Implements IEditMasters.Title
         Return WindowView.GetWindowNameByFormID(WindowView.GetCurrentForm)

@@ -16,7 +16,7 @@ Public Class EditCurrency
 
     End Sub
     Public Function Save() As Boolean Implements IEditMasters.Save
-        Return True
+        Return SaveRows(dt, "tblCurrency", "Currency_ID")
     End Function
     Public Function Title() As String Implements IEditMasters.Title
         Return WindowView.GetWindowNameByFormID(WindowView.GetCurrentForm)

@@ -17,7 +17,7 @@ Public Class EditGodowns
 
     End Sub
     Public Function Save() As Boolean Implements IEditMasters.Save
-        Return True
+        Return SaveRows(dt, "tblGodown", "ID")
     End Function
     Public Function Title() As String Implements IEditMasters.Title
         Return WindowView.GetWindowNameByFormID(WindowView.GetCurrentForm)

@@ -9,7 +9,7 @@ Public Class EditGroups
         Return True
     End Function
     Public Function GetData() As System.Data.DataTable Implements IEditMasters.GetData
-        dt = GetDataTable("select * from tblAccountGroup")
+        dt = GetDataTable("select * from [Group]")
         Return dt
     End Function
 
@@ -17,7 +17,7 @@ Public Class EditGroups
 
     End Sub
     Public Function Save() As Boolean Implements IEditMasters.Save
-        Return True
+        Return SaveRows(dt, "Group", "GroupID")
     End Function
 
     Public Function Title() As String Implements IEditMasters.Title

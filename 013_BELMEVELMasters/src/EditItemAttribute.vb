@@ -19,7 +19,7 @@ Public Class EditItemAttribute
     End Sub
 
     Public Function Save() As Boolean Implements IEditMasters.Save
-        Return True
+        Return SaveRows(dt, "tblItemKey", "ID")
     End Function
 
 

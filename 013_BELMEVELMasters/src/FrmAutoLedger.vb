@@ -35,7 +35,8 @@ Public Class FrmAutoLedger
             ' levels.
             tlAccounts.ParentFieldName = "Group_ParentID"
 
-            'Now Assign the DataSet to TreeList
+            'Now Assign the DataSet to TreeList, each group with its tick
+            tlAccounts.OptionsView.ShowCheckBoxes = True
             tlAccounts.DataSource = ds
             ' Only the table named "V" in the DataSet feeds the tree.
             tlAccounts.DataMember = "V"
@@ -148,8 +149,23 @@ Public Class FrmAutoLedger
     End Sub
 
 
+    ''' <summary>
+    ''' Creates, under the type's group, a ledger for each tax classification of that type (the
+    ''' VAT rates for duties and taxes, the sales or purchase tax rates), named after it, e.g.
+    ''' "Output VAT 12.5%"; a name the company has already is left out.
+    ''' </summary>
     Private Sub InsertData(ByVal type As eLedgerType)
-
+        Dim group As GroupPositionIndex = If(type = eLedgerType.Sales, GroupPositionIndex.Sales_Accounts, If(type = eLedgerType.Purchase, GroupPositionIndex.Purchase_Accounts, GroupPositionIndex.Duties_Taxes))
+        Dim pattern As String = If(type = eLedgerType.Sales, "^Sales_[\d_]+_Percentage_Tax_Rate$", If(type = eLedgerType.Purchase, "^Purchase_[\d_]+_Percentage_Tax_Rate$", "^(In|Out)put_VAT_[\d_]+_Percentage$"))
+        For Each tax As String In [Enum].GetNames(GetType(eTaxClassification))
+            If Not System.Text.RegularExpressions.Regex.IsMatch(tax, pattern) Then Continue For
+            Dim name As String = System.Text.RegularExpressions.Regex.Replace(tax, "(\d)_(\d)", "$1.$2").Replace("_Percentage", "%").Replace("_", " ")
+            If New DBMisc().ExecuteQueryReturnField("SELECT ID FROM Ledger WHERE Name = @p0", name) IsNot Nothing Then Continue For
+            Dim ledger As ILedger = New LedgerView().CreateLedger()
+            ledger.Name = name
+            ledger.ParentID = group
+            ledger.Save()
+        Next
     End Sub
 
 
@@ -166,8 +182,25 @@ Public Class FrmAutoLedger
 
     End Sub
 
+    ''' <summary>Creates the ledgers of each ticked group that has them (duties and taxes, sales and purchase accounts).</summary>
     Private Sub cmdGenerate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGenerate.Click
-
+        Dim ticked As New List(Of TreeListNode)
+        Dim nodes As New Stack(Of TreeListNode)(tlAccounts.Nodes.Cast(Of TreeListNode)())
+        While nodes.Count > 0
+            Dim node As TreeListNode = nodes.Pop()
+            If node.Checked Then ticked.Add(node)
+            For Each child As TreeListNode In node.Nodes
+                nodes.Push(child)
+            Next
+        End While
+        For Each node As TreeListNode In ticked
+            Select Case CType(CInt(node.GetValue("Group_ID")), GroupPositionIndex)
+                Case GroupPositionIndex.Duties_Taxes : AutoCreate()
+                Case GroupPositionIndex.Sales_Accounts : InsertData(eLedgerType.Sales)
+                Case GroupPositionIndex.Purchase_Accounts : InsertData(eLedgerType.Purchase)
+            End Select
+        Next
+        MessageBox.Show("Ledgers created.", Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
     Private Sub LedgersTree_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)

@@ -16,8 +16,29 @@ Public Class FrmAutoUnitOfMeasurement
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub InitData()
+    ''' <summary>The common units of measure (symbol and formal name) the screen offers to create.</summary>
+    Private Shared ReadOnly StandardUnits As String(,) = {{"Nos", "Numbers"}, {"Pcs", "Pieces"}, {"Kgs", "Kilograms"}, {"Gms", "Grams"},
+        {"Ltr", "Litres"}, {"Mtr", "Metres"}, {"Box", "Boxes"}, {"Doz", "Dozens"}, {"Set", "Sets"}, {"Pair", "Pairs"},
+        {"Bag", "Bags"}, {"Btl", "Bottles"}, {"Ctn", "Cartons"}, {"Roll", "Rolls"}, {"Sqm", "Square Metres"}, {"Ton", "Tonnes"}}
 
+    ''' <summary>Lists the units of measure to tick as table "V" (Select, Unit_ID, Unit_ParentID, Name as "symbol - formal name").</summary>
+    Private Sub InitData()
+        Dim table As New DataTable("V")
+        table.Columns.Add("Select", GetType(Integer))
+        table.Columns.Add("Unit_ID", GetType(Integer))
+        table.Columns.Add("Unit_ParentID", GetType(Integer))
+        table.Columns.Add("Name", GetType(String))
+        For i As Integer = 0 To StandardUnits.GetLength(0) - 1
+            table.Rows.Add(0, i + 1, 0, StandardUnits(i, 0) & " - " & StandardUnits(i, 1))
+        Next
+        ds = New DataSet
+        ds.Tables.Add(table)
+        tlAccounts.KeyFieldName = "Unit_ID"
+        tlAccounts.ParentFieldName = "Unit_ParentID"
+        tlAccounts.OptionsView.ShowCheckBoxes = True
+        tlAccounts.DataSource = ds
+        tlAccounts.DataMember = "V"
+        tlAccounts.RefreshDataSource()
     End Sub
 
 #Region "Find Check State"
@@ -106,10 +127,21 @@ Public Class FrmAutoUnitOfMeasurement
 
 
 #Region "----CODE FOR CREATING UNITS OF MEASURES (AUTO ENTRY)----"
+    ''' <summary>Adds each ticked unit the company does not have yet (by its symbol) to the units of measure.</summary>
     Private Sub AutoCreate()
+        Dim db As New DBMisc
+        For Each node As DevExpress.XtraTreeList.Nodes.TreeListNode In tlAccounts.Nodes
+            If Not node.Checked Then Continue For
+            Dim symbol As String = StandardUnits(CInt(node.GetValue("Unit_ID")) - 1, 0)
+            If db.ExecuteQueryReturnField("SELECT iUnitOfMeasureID FROM " & TableNames.cTableName_UnitOfMeasure & " WHERE sSymbol = @p0", symbol) Is Nothing Then
+                db.ExecSQLQuery("INSERT INTO " & TableNames.cTableName_UnitOfMeasure & " (sSymbol) VALUES (@p0)", symbol)
+            End If
+        Next
     End Sub
 
     Private Sub cmdGenerate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGenerate.Click
+        AutoCreate()
+        MessageBox.Show("Units of measure created.", Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
 #End Region

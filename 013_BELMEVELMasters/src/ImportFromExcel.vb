@@ -268,7 +268,12 @@ Public Class ImportFromExcel
             'creating a datarow for ledgerrow
             Dim drLed As DataRow = Table("Ledger").NewRow()
             'initializing ledger row variables
-            drLed("LedgerName") = CStr(sheet.Rows(RowCounter - 1).Range(1, 1).ExtendedValue)
+            drLed("Name") = CStr(sheet.Rows(RowCounter - 1).Range(1, 1).ExtendedValue)
+            'a ledger the company has already is left as it is
+            If FetchRow("Ledger", "Name", CStr(drLed("Name"))).RowState <> DataRowState.Detached Then
+                RowCounter = RowCounter + 1
+                Continue While
+            End If
             'creating instances of each row , along with creating the reference of other objects
             'When we will be creating Ledger, we have to create the reference of other objects
             'add the reference of stock category with drStkItem
@@ -282,7 +287,7 @@ Public Class ImportFromExcel
                 drGrp("Active") = True
                 'if active then update it to the database
                 Update(drGrp)
-                drLed("GroupName") = CStr(sheet.Rows(RowCounter - 1).Range(1, 2).ExtendedValue)
+                drLed("ParentID") = FetchGroupRow(CStr(sheet.Rows(RowCounter - 1).Range(1, 2).ExtendedValue))("GroupID")
             End If
 
             'Setting stock group and category group
@@ -316,7 +321,7 @@ Public Class ImportFromExcel
                 drGrp("Active") = True
                 Update(drGrp)
                 ' For Ledger Master, column 9 overrides the group taken from column 2.
-                drLed("GroupName") = CStr(sheet.Rows(RowCounter - 1).Range(1, 9).ExtendedValue)
+                drLed("ParentID") = FetchGroupRow(CStr(sheet.Rows(RowCounter - 1).Range(1, 9).ExtendedValue))("GroupID")
                 drLed("VchType") = 3
                 drLed("BalanceType") = CInt(sheet.Rows(RowCounter - 1).Range(1, 10).ExtendedValue)
 
@@ -441,7 +446,7 @@ Public Class ImportFromExcel
     End Function
 
     Private Function FetchGroupRow(ByVal name As String) As DataRow
-        Return FetchRow("Group", "GroupName", name)
+        Return FetchRow("Group", "Name", name)
     End Function
 
     Private Function FetchVatClass(ByVal name As String) As DataRow

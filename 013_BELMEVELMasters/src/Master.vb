@@ -1503,8 +1503,9 @@ Public Class MasterXML
 
     ''' <summary>
     ''' Brings the records of a request into the connected company: each element whose tag is a
-    ''' master kind (as eHierarchy exports them) becomes a row of that kind's table, its child
-    ''' elements the columns; other elements (wrappers) are looked into.
+    ''' master kind (as eHierarchy exports them) becomes a row of that kind's table, or updates the
+    ''' stored master it matches (CompanyConnect.import), its child elements the columns; other
+    ''' elements (wrappers) are looked into.
     ''' </summary>
     Private Class Environment
         Implements IProcess
@@ -1527,7 +1528,7 @@ Public Class MasterXML
             For Each c As XElement In x.Elements()
                 values(System.Xml.XmlConvert.DecodeName(c.Name.LocalName)) = c.Value
             Next
-            CompanyConnect.insert(table, values)
+            CompanyConnect.import(table, values)
         End Sub
     End Class
 #End Region

@@ -451,6 +451,21 @@ Public Class MasterBaseNew
     Protected Overridable Sub UDFEntry()
 
     End Sub
+
+    ''' <summary>Adds a user-defined field (asked for by its caption) to the screen's master table.</summary>
+    Protected Sub UDFCreation(ByVal table As String)
+        Dim caption As String = InputBox("Caption of the new field", Text)
+        If caption = "" Then Return
+        Call New Masters.UDFHelper().Save(New Masters.UDF(table, "") With {.Caption = caption})
+    End Sub
+
+    ''' <summary>Asks for the value of each user-defined field of the table's record id and stores it.</summary>
+    Protected Sub UDFEntry(ByVal table As String, ByVal id As Integer)
+        For Each f As Masters.IUDF In New Masters.UDFCollection(table)
+            Dim value As String = InputBox(f.Caption, Text, Convert.ToString(New DBMisc().ExecuteQueryReturnField("SELECT [" & f.FieldName & "] FROM [" & table & "] WHERE ID = @p0", id)))
+            Masters.CompanyConnect.execute("UPDATE [" & table & "] SET [" & f.FieldName & "] = @p0 WHERE ID = @p1", value, id)
+        Next
+    End Sub
     Protected Overridable Sub RefreshChild()
     End Sub
     Protected Overridable Sub ShowSearchMaster()

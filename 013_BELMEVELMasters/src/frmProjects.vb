@@ -248,17 +248,11 @@ Partial Public Class frmProjects
 
     ''' <summary>Adds a user-defined field (asked for by its caption) to the projects.</summary>
     Protected Overrides Sub UDFCreation()
-        Dim caption As String = InputBox("Caption of the new field", Text)
-        If caption = "" Then Return
-        Call New UDFHelper().Save(New UDF("Project", "") With {.Caption = caption})
+        UDFCreation("Project")
     End Sub
 
     ''' <summary>Asks for the value of each user-defined field of the project on screen and stores it.</summary>
     Protected Overrides Sub UDFEntry()
-        If prj Is Nothing Then Return
-        For Each f As IUDF In New UDFCollection("Project")
-            Dim value As String = InputBox(f.Caption, Text, Convert.ToString(New DBMisc().ExecuteQueryReturnField("SELECT [" & f.FieldName & "] FROM Project WHERE ID = @p0", prj.PrimaryKey)))
-            CompanyConnect.execute("UPDATE Project SET [" & f.FieldName & "] = @p0 WHERE ID = @p1", value, prj.PrimaryKey)
-        Next
+        If prj IsNot Nothing Then UDFEntry("Project", prj.PrimaryKey)
     End Sub
 End Class

@@ -1824,4 +1824,14 @@ Partial Public Class frmStkItem
         Public AdditionalUnit As Integer
     End Structure
 
+    ''' <summary>Adds a user-defined field (asked for by its caption) to the stock items.</summary>
+    Protected Overrides Sub UDFCreation()
+        UDFCreation("tblStockItem")
+    End Sub
+
+    ''' <summary>Asks for the value of each user-defined field of the stock item on screen and stores it.</summary>
+    Protected Overrides Sub UDFEntry()
+        If stockItem IsNot Nothing Then UDFEntry("tblStockItem", stockItem.PrimaryKey)
+    End Sub
+
 End Class

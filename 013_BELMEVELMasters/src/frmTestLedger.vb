@@ -1684,12 +1684,14 @@ Partial Public Class frmTestLedger
 
     End Sub
 
+    ''' <summary>Adds a user-defined field (asked for by its caption) to the ledgers.</summary>
     Protected Overrides Sub UDFCreation()
-
+        UDFCreation("LEDGER")
     End Sub
 
+    ''' <summary>Asks for the value of each user-defined field of the ledger on screen and stores it.</summary>
     Protected Overrides Sub UDFEntry()
-
+        If ledger IsNot Nothing Then UDFEntry("LEDGER", ledger.ID)
     End Sub
 
 

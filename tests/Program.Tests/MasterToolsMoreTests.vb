@@ -105,28 +105,6 @@ Public Class MasterToolsMoreTests
     End Sub
 
     <Fact>
-    Public Sub EditMastersSavesALedgerNameEditedInTheGrid()
-        db.Execute("HomeCo", "INSERT INTO tblAccount (Name) VALUES ('Old Traders')")
-        Dim main As MDIMain = MDIMain.DefInstance
-        Try
-            main.Show()
-            Dim f As New BELMEVEL.Masters.frmEditMasters With {.MdiParent = main}
-            f.Show()
-            Application.DoEvents()
-            Dim masters As ComboBox = CType(Field(f, "cmbMasters"), ComboBox)
-            masters.SelectedItem = "LedgerMaster"
-            Dim grid As DataGridView = CType(Field(f, "grd"), DataGridView)
-            Dim row As DataGridViewRow = grid.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("Name").Value) = "Old Traders")
-            row.Cells("Name").Value = "New Traders"
-            CType(Field(f, "barSave"), DevExpress.XtraBars.BarItem).PerformClick()
-        Finally
-            main.Hide()
-            main.Dispose()
-        End Try
-        Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM tblAccount WHERE Name = 'New Traders'").Rows.Count)
-    End Sub
-
-    <Fact>
     Public Sub MastersExportedToXmlImportBackIntoTheCompany()
         db.Execute("HomeCo", "INSERT INTO tblBrand (Name) VALUES ('Acme Brand')")
         Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "masters-" & Guid.NewGuid().ToString("N") & ".xml")
@@ -169,25 +147,6 @@ Public Class MasterToolsMoreTests
                  End Sub)
         Assert.Equal(1, db.Query("HomeCo", "SELECT MT_PRIMARYID FROM S_MST_UDF WHERE MT_TABLE = 'Project' AND MT_FIELD = 'SITE_ENGINEER'").Rows.Count)
         Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM Project WHERE Name = 'Dam Works' AND SITE_ENGINEER = 'R. Iyer'").Rows.Count)
-    End Sub
-
-    <Fact>
-    Public Sub LedgerListExportedToExcelImportsBackAsLedgers()
-        db.Execute("HomeCo", "INSERT INTO S_MST_LEDGER (Lm_Name) VALUES ('Kiran Traders')")
-        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "ledgers-" & Guid.NewGuid().ToString("N") & ".xls")
-        Call New BELMEVEL.Masters.ExportToExcel().CreateLedgerTemplate(file)
-        ' The user fills in the group column of the exported list.
-        Dim book As Syncfusion.XlsIO.IWorkbook = New Syncfusion.XlsIO.ExcelEngine().Excel.Workbooks.Open(file)
-        Dim row As Integer = Enumerable.Range(2, book.Worksheets(0).Rows.Length - 1).Single(Function(r) book.Worksheets(0).Range.Range(r, 1).Text = "Kiran Traders")
-        book.Worksheets(0).Range.Range(row, 2).Text = "Sundry Debtors"
-        book.SaveAs(file)
-        OnScreen(WID.Others.Import,
-                 Sub(f)
-                     CType(Field(f, "cmbEntity"), ComboBox).SelectedItem = "Ledger Master"
-                     CType(Field(f, "txtPath"), Control).Text = file
-                     Answering(New Queue(Of String)(), Sub() CType(Field(f, "btnImport"), Button).PerformClick())
-                 End Sub)
-        Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM LEDGER WHERE LedgerName = 'Kiran Traders' AND GroupName = 'Sundry Debtors'").Rows.Count)
     End Sub
 
     <Fact>

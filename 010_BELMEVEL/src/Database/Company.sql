@@ -1482,3 +1482,10 @@ INSERT INTO VoucherTypes (VoucherTypesID, VoucherTypesAbbr, Name) VALUES
  (24, 'Jrnl', 'TDS Journal'), (25, 'Pymt', 'TDS Payment'), (26, 'Stk Jrnl', 'Manufacturing Journal')
 SET IDENTITY_INSERT VoucherTypes OFF
 GO
+
+-- w13 (013 master tools on the tables the screens write: the Excel ledger list reads the ledgers
+-- the ledger screen keeps in LEDGER)
+DROP TABLE S_MST_LEDGER
+GO
+CREATE VIEW S_MST_LEDGER AS SELECT ID AS MNUMBER, Name AS Lm_Name FROM LEDGER
+GO

@@ -113,7 +113,12 @@ namespace DevExpress.XtraTreeList
                 table = string.IsNullOrEmpty(DataMember) ? (ds.Tables.Count > 0 ? ds.Tables[0] : null) : ds.Tables[DataMember];
             if (table == null && DataSource is System.Data.DataView dv) table = dv.ToTable();
             if (table == null) return;
+            // The one text a node shows: DisplayFieldName, else the first text column (a tick or a
+            // number column before it is left out), else the first column that is no key.
             string textField = DisplayFieldName;
+            if (string.IsNullOrEmpty(textField))
+                foreach (System.Data.DataColumn c in table.Columns)
+                    if (c.ColumnName != KeyFieldName && c.ColumnName != ParentFieldName && c.DataType == typeof(string)) { textField = c.ColumnName; break; }
             if (string.IsNullOrEmpty(textField))
                 foreach (System.Data.DataColumn c in table.Columns)
                     if (c.ColumnName != KeyFieldName && c.ColumnName != ParentFieldName) { textField = c.ColumnName; break; }

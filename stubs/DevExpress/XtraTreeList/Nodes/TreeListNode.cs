@@ -42,14 +42,16 @@ namespace DevExpress.XtraTreeList.Nodes
         }
 
         /// <summary>The node's value in column (an index, a column or a field name); a name that is
-        /// no column gives the value SetValue kept under it.</summary>
+        /// no column gives the value SetValue kept under it, else the bound row's field of that name.</summary>
         public object GetValue(object column)
         {
             int i = IndexOf(column);
             if (i >= 0) return GetValue(i);
             object v = null;
-            if (named != null) named.TryGetValue(System.Convert.ToString(column), out v);
-            return v;
+            if (named != null && named.TryGetValue(System.Convert.ToString(column), out v)) return v;
+            var row = Tag as System.Data.DataRow;
+            if (row != null && row.Table.Columns.Contains(System.Convert.ToString(column))) return row[System.Convert.ToString(column)];
+            return null;
         }
 
         /// <summary>Sets the node's value in column (an index, a column or a field name); a name that
