@@ -22,7 +22,7 @@ Public Class EditCostCategory
         Return WindowView.GetWindowNameByFormID(WindowView.GetCurrentForm)
     End Function
     Public Function UniqueIdentifier() As String Implements IEditMasters.UniqueIdentifier
-        Return "StockGroupMaster"
+        Return "CostCategoryMaster"
     End Function
 
 End Class

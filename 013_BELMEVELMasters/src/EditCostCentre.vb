@@ -22,6 +22,6 @@ Public Class EditCostCentre
         Return WindowView.GetWindowNameByFormID(WindowView.GetCurrentForm)
     End Function
     Public Function UniqueIdentifier() As String Implements IEditMasters.UniqueIdentifier
-        Return "StockGroupMaster"
+        Return "CostCentreMaster"
     End Function
 End Class

@@ -43,22 +43,25 @@ Public Class ImportFromExcel
 
         Dim RowCounter As Integer = 2 'intialise the starting rowcounter in excel to 2
         Dim blnImported As Boolean = False 'assume that it is not imported to database
-        ' iLast is the row count used for progress: the first-column value of Rows(2) passed
-        ' through CInt. A non-numeric value there throws. A 0 makes 100 / iLast infinity, and CInt
-        ' then overflows.
-        Dim iLast As Integer = CInt(sheet.Rows(2).Range(1, 1).ExtendedValue) 'take the last value
+        'the number of item rows, for the progress bar
+        Dim iLast As Integer = sheet.Rows.Length - 1
 
         'now loop to check if the last valueor activecell value is not nothing
         'in each iteration take each value in activecell and check till we get nothing
-        While Not (sheet.Rows(RowCounter - 1).Range(1, 1).ExtendedValue = Nothing)
+        While RowCounter <= sheet.Rows.Length AndAlso Not (sheet.Rows(RowCounter - 1).Range(1, 1).ExtendedValue = Nothing)
             'raise manully an event to update progress bar
             RaiseEvent UpdateProgress(CInt(100 / iLast))
 
             'creating instances of each row , along with creating the reference of other objects
             'When we will be creating StockItems, we have to create the reference of other objects
-            Dim drStkItem As DataRow = Table("StockItem").NewRow()
-            drStkItem("StockItemName") = CStr(sheet.Rows(RowCounter - 1).Range(1, 1).ExtendedValue)
-            drStkItem("NarrationName") = CStr(sheet.Rows(RowCounter - 1).Range(1, 2).ExtendedValue)
+            Dim drStkItem As DataRow = Table("tblStockItem").NewRow()
+            drStkItem("Name") = CStr(sheet.Rows(RowCounter - 1).Range(1, 1).ExtendedValue)
+            'an item the company has already is left as it is
+            If FetchRow("tblStockItem", "Name", CStr(drStkItem("Name"))).RowState <> DataRowState.Detached Then
+                RowCounter = RowCounter + 1
+                Continue While
+            End If
+            drStkItem("Description") = CStr(sheet.Rows(RowCounter - 1).Range(1, 2).ExtendedValue)
 
             'check conditions to add the stockgroup value in database
             'not adding value if the textbox is empty
@@ -115,7 +118,7 @@ Public Class ImportFromExcel
             'Pick unitofmeasurement, alternate unit and its value by activecell to add values to databsae
 
             'checking for unitofmeasure and adding to database
-            Dim drUOM As DataRow = Table("UnitsOfMeasure").NewRow() 'creating a new reference of objTpdsStoreItem for unitofmeasure
+            Dim drUOM As DataRow = Table("tblUnitOfMeasurements").NewRow() 'creating a new reference of objTpdsStoreItem for unitofmeasure
             If sheet.Rows(RowCounter - 1).Range(1, 8).ExtendedValue Is Nothing Then
                 Throw New ConstraintException("Unit of Measure Cannot be empty in Excel File.")
             Else
@@ -124,7 +127,7 @@ Public Class ImportFromExcel
             End If
 
             'copying the drUOM to UnitOfmeasureRow 
-            Dim UnitOfMeasureRow As DataRow = Table("UnitsOfMeasure").NewRow()
+            Dim UnitOfMeasureRow As DataRow = Table("tblUnitOfMeasurements").NewRow()
 
             UnitOfMeasureRow("Active") = drUOM("Active")
             UnitOfMeasureRow("AddNew") = drUOM("AddNew")
@@ -133,12 +136,12 @@ Public Class ImportFromExcel
             UnitOfMeasureRow("BaseUnitID") = drUOM("BaseUnitID")
             UnitOfMeasureRow("AlternateUnitID") = drUOM("AlternateUnitID")
             UnitOfMeasureRow("CoefficientOfUnit") = drUOM("CoefficientOfUnit")
-            UnitOfMeasureRow("SymbolName") = drUOM("SymbolName")
+            UnitOfMeasureRow("sSymbol") = drUOM("sSymbol")
             UnitOfMeasureRow("Narration") = drUOM("Narration")
             'if unit of measure does not exist already then add and update to measure dataset
-            If Table("UnitsOfMeasure").Select("UnitOfMeasure = '" & CStr(drUOM("UnitOfMeasure")).Replace("'", "''") & "'").Length() = 0 Then
-                Table("UnitsOfMeasure").Rows.Add(UnitOfMeasureRow) 'update UnitofMeasureRow with new UnitOfMeasureRow
-                Table("UnitsOfMeasure").AcceptChanges() 'accept the changes
+            If Table("tblUnitOfMeasurements").Select("sSymbol = '" & CStr(drUOM("sSymbol")).Replace("'", "''") & "'").Length() = 0 Then
+                Table("tblUnitOfMeasurements").Rows.Add(UnitOfMeasureRow) 'update UnitofMeasureRow with new UnitOfMeasureRow
+                Table("tblUnitOfMeasurements").AcceptChanges() 'accept the changes
                 Update(UnitOfMeasureRow)  'update to the database
             End If
 
@@ -162,7 +165,7 @@ Public Class ImportFromExcel
                 'accessing the value from the alternate row of activecell and feeding to database
 
                 'copy the values of drAUOM to AlternateUnitRow
-                Dim AlternateUnitRow As DataRow = Table("UnitsOfMeasure").NewRow()
+                Dim AlternateUnitRow As DataRow = Table("tblUnitOfMeasurements").NewRow()
 
                 'enforcing the value drAUOM in AlternateUnitRow
                 AlternateUnitRow("Active") = drAUOM("Active")
@@ -172,12 +175,12 @@ Public Class ImportFromExcel
                 AlternateUnitRow("BaseUnitID") = drAUOM("BaseUnitID")
                 AlternateUnitRow("AlternateUnitID") = drAUOM("AlternateUnitID")
                 AlternateUnitRow("CoefficientOfUnit") = drAUOM("CoefficientOfUnit")
-                AlternateUnitRow("SymbolName") = drAUOM("SymbolName")
+                AlternateUnitRow("sSymbol") = drAUOM("sSymbol")
                 AlternateUnitRow("Narration") = drAUOM("Narration")
                 'updating the alternate unit to unitofmeasuredataset
-                If Table("UnitsOfMeasure").Select("UnitOfMeasure = '" & CStr(drAUOM("UnitOfMeasure")).Replace("'", "''") & "'").Length() = 0 Then
-                    Table("UnitsOfMeasure").Rows.Add(AlternateUnitRow)
-                    Table("UnitsOfMeasure").AcceptChanges()
+                If Table("tblUnitOfMeasurements").Select("sSymbol = '" & CStr(drAUOM("sSymbol")).Replace("'", "''") & "'").Length() = 0 Then
+                    Table("tblUnitOfMeasurements").Rows.Add(AlternateUnitRow)
+                    Table("tblUnitOfMeasurements").AcceptChanges()
                     Update(AlternateUnitRow) 'update to the database
                 End If
 
@@ -224,8 +227,8 @@ Public Class ImportFromExcel
             Catch ex As Exception
             End Try
 
-            Table("StockItem").Rows.Add(drStkItem) : Update(drStkItem)
-            Table("StockItem").AcceptChanges()
+            Table("tblStockItem").Rows.Add(drStkItem) : Update(drStkItem)
+            Table("tblStockItem").AcceptChanges()
 
             RowCounter = RowCounter + 1
         End While
@@ -235,7 +238,7 @@ Public Class ImportFromExcel
     End Function
     'defining functions to generate unit of measure
     Private Function GenerateUnitOfMeasure(ByVal symbolName As String) As DataRow
-        Dim UOM As DataRow = FetchRow("UnitsOfMeasure", "SymbolName", symbolName)
+        Dim UOM As DataRow = FetchRow("tblUnitOfMeasurements", "sSymbol", symbolName)
         If UOM.RowState = DataRowState.Detached Then UOM("UnitOfMeasure") = symbolName
         Return UOM
     End Function
@@ -434,15 +437,15 @@ Public Class ImportFromExcel
     End Function
 
     Private Function FetchStockGroupRow(ByVal name As String) As DataRow
-        Return FetchRow("StockGroup", "StockGroupName", name)
+        Return FetchRow("StockGroup", "Name", name)
     End Function
 
     Private Function FetchStockCategoryRow(ByVal name As String) As DataRow
-        Return FetchRow("StockCategory", "StockCategoryName", name)
+        Return FetchRow("tblStockCategory", "Name", name)
     End Function
 
     Private Function FetchManufacturer(ByVal name As String) As DataRow
-        Return FetchRow("Manufacturer", "ManufacturerName", name)
+        Return FetchRow("tblManufacturer", "Name", name)
     End Function
 
     Private Function FetchGroupRow(ByVal name As String) As DataRow

@@ -30,6 +30,8 @@ Public Class frmEditMasters
             cmbMasters.Items.Add(m.UniqueIdentifier())
         Next
         AddHandler cmbMasters.SelectedIndexChanged, AddressOf cmbMasters_SelectedIndexChanged
+        ' The grid fills what the title panel and the tool bar leave.
+        grd.BringToFront()
     End Sub
 
     Private Sub barSave_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barSave.ItemClick

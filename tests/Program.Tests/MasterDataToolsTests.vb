@@ -107,28 +107,46 @@ Public Class MasterDataToolsTests
         End Try
     End Sub
 
-    <Fact>
-    Public Sub LedgersExportedToExcelImportBackIntoASecondCompanyUnderTheirGroupsOnce()
-        MakeLedger("Excel Ledger One", 200)
-        MakeLedger("Excel Ledger Two", 160)
-        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "ledgers-" & Guid.NewGuid().ToString("N") & ".xls")
-        Call New BELMEVEL.Masters.ExportToExcel().CreateLedgerTemplate(file)
-        ' The user fills in the group column of the exported list.
+    ''' <summary>Opens the exported list file, lets fill write the cells the user adds to each row after the name (row, name) and saves it.</summary>
+    Private Shared Sub FillIn(ByVal file As String, ByVal fill As Action(Of Syncfusion.XlsIO.IRange, String))
         Dim book As Syncfusion.XlsIO.IWorkbook = New Syncfusion.XlsIO.ExcelEngine().Excel.Workbooks.Open(file)
         Dim sheet As Syncfusion.XlsIO.IWorksheet = book.Worksheets(0)
         For r As Integer = 2 To sheet.Rows.Length
-            sheet.Range.Range(r, 2).Text = If(sheet.Range.Range(r, 1).Text = "Excel Ledger Two", "Sundry Creditors", "Sundry Debtors")
+            fill(sheet.Rows(r - 1), sheet.Range.Range(r, 1).Text)
         Next
         book.SaveAs(file)
+    End Sub
+
+    <Fact>
+    Public Sub ListsExportedToExcelImportBackIntoASecondCompanyUnderTheirGroupsOnce()
+        MakeLedger("Excel Ledger One", 200)
+        MakeLedger("Excel Ledger Two", 160)
+        MakeStockItem("Excel Item One")
+        MakeStockItem("Excel Item Two")
+        Dim ledgers As String = IO.Path.Combine(IO.Path.GetTempPath(), "ledgers-" & Guid.NewGuid().ToString("N") & ".xls")
+        Dim items As String = IO.Path.Combine(IO.Path.GetTempPath(), "items-" & Guid.NewGuid().ToString("N") & ".xls")
+        Call New BELMEVEL.Masters.ExportToExcel().CreateLedgerTemplate(ledgers)
+        Call New BELMEVEL.Masters.ExportToExcel().CreateStockItemTemplate(items)
+        ' The user fills in the columns after the names: a ledger's group; an item's stock group, category, re-order level, unit and VAT class.
+        FillIn(ledgers, Sub(row, name) row.Range(1, 2).Text = If(name = "Excel Ledger Two", "Sundry Creditors", "Sundry Debtors"))
+        FillIn(items, Sub(row, name)
+                          row.Range(1, 3).Text = "Metals"
+                          row.Range(1, 4).Text = "Raw"
+                          row.Range(1, 6).Text = "10"
+                          row.Range(1, 8).Text = "Nos"
+                          row.Range(1, 14).Text = "VAT 12.5%"
+                      End Sub)
         db.CreateCompanyDatabase("ExcelSecondCo")
         Try
             gCompany.Database = "ExcelSecondCo"
             For i As Integer = 1 To 2
-                OnScreen(WID.Others.Import, Sub(f)
-                                                CType(Field(f, "cmbEntity"), ComboBox).SelectedItem = "Ledger Master"
-                                                CType(Field(f, "txtPath"), Control).Text = file
-                                                Answering(New Queue(Of String)(), Sub() CType(Field(f, "btnImport"), Button).PerformClick())
-                                            End Sub)
+                For Each list As String() In {New String() {"Ledger Master", ledgers}, New String() {"Stock Item Master", items}}
+                    OnScreen(WID.Others.Import, Sub(f)
+                                                    CType(Field(f, "cmbEntity"), ComboBox).SelectedItem = list(0)
+                                                    CType(Field(f, "txtPath"), Control).Text = list(1)
+                                                    Answering(New Queue(Of String)(), Sub() CType(Field(f, "btnImport"), Button).PerformClick())
+                                                End Sub)
+                Next
             Next
         Finally
             gCompany.Database = "HomeCo"
@@ -136,6 +154,10 @@ Public Class MasterDataToolsTests
         Assert.Equal(1, Count("ExcelSecondCo", "SELECT ID FROM LEDGER WHERE Name = 'Excel Ledger One' AND ParentID = 200"))
         Assert.Equal(1, Count("ExcelSecondCo", "SELECT ID FROM LEDGER WHERE Name = 'Excel Ledger Two' AND ParentID = 160"))
         Assert.Equal(1, Count("ExcelSecondCo", "SELECT GroupID FROM [Group] WHERE Name = 'Sundry Creditors'"))
+        Assert.Equal(1, Count("ExcelSecondCo", "SELECT ID FROM tblStockItem WHERE Name = 'Excel Item One' AND StockGroupName = 'Metals'"))
+        Assert.Equal(1, Count("ExcelSecondCo", "SELECT ID FROM tblStockItem WHERE Name = 'Excel Item Two'"))
+        Assert.Equal(1, Count("ExcelSecondCo", "SELECT StockGroupID FROM StockGroup WHERE Name = 'Metals'"))
+        Assert.Equal(1, Count("ExcelSecondCo", "SELECT iUnitOfMeasureID FROM tblUnitOfMeasurements WHERE sSymbol = 'Nos'"))
     End Sub
 
     <Fact>

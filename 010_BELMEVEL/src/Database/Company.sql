@@ -1489,3 +1489,19 @@ DROP TABLE S_MST_LEDGER
 GO
 CREATE VIEW S_MST_LEDGER AS SELECT ID AS MNUMBER, Name AS Lm_Name FROM LEDGER
 GO
+-- The stock items the Excel stock item import adds to tblStockItem, with the stock groups, categories,
+-- manufacturers, units of measure, alternate units and VAT classes it looks up or adds (013 ImportFromExcel.ImportStockItem).
+ALTER TABLE tblStockItem ADD StockGroupName nvarchar(255) NULL, StockCategoryName nvarchar(255) NULL, ManufacturerName nvarchar(255) NULL, ReorderLevel decimal(18,4) NULL, StockUOMCoefficient decimal(18,4) NULL, NumberOfUnits decimal(18,4) NULL, BatchApplicable bit NULL, SerialApplicable bit NULL, RateOfConversion decimal(18,4) NULL, UOM nvarchar(50) NULL, ConversionRate decimal(18,4) NULL, ActivateOn datetime NULL, CreatedOn datetime NULL, CreatedBy nvarchar(255) NULL, ModifiedOn datetime NULL, ModifiedBy nvarchar(255) NULL, Tax_ID int NULL, TaxName nvarchar(255) NULL, HSCode nvarchar(50) NULL, SubItemOf nvarchar(255) NULL
+GO
+ALTER TABLE StockGroup ADD Active bit NULL
+GO
+ALTER TABLE tblStockCategory ADD Active bit NULL
+GO
+ALTER TABLE tblManufacturer ADD Active bit NULL
+GO
+ALTER TABLE tblUnitOfMeasurements ADD Active bit NULL, AddNew bit NULL, UQC nvarchar(50) NULL, UnitOfMeasure nvarchar(100) NULL, BaseUnitID int NULL, AlternateUnitID int NULL, CoefficientOfUnit decimal(18,4) NULL, Narration nvarchar(255) NULL
+GO
+CREATE TABLE AlternateUnits (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, BaseUnit nvarchar(50) NULL, AlternateUnit nvarchar(50) NULL, ConversionForBase decimal(18,4) NULL, ReorderValue decimal(18,4) NULL)
+GO
+CREATE TABLE Taxes (Tax_ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, TaxName nvarchar(255) NULL, Active bit NULL)
+GO

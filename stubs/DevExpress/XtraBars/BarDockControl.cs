@@ -6,6 +6,9 @@ namespace DevExpress.XtraBars
 {
     public class BarDockControl : Panel
     {
+        /// <summary>As high (or wide) as the bars it holds; without bars it takes no room.</summary>
+        public BarDockControl() { AutoSize = true; AutoSizeMode = AutoSizeMode.GrowAndShrink; }
+
         public BarManager Manager { get; set; }
     }
 }
