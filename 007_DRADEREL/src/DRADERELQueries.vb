@@ -32,6 +32,9 @@ Public Module DRADERELQueries
     ''' <summary>@p0 LedgerID, @p1 VouchersID, @p2 ID, @p3 bill type, @p4 name, @p5 amount.</summary>
     Public Const INTERESTCOLLECTION As String = "INSERT INTO InterestCollections (LedgerID, VouchersID, ID, BillType, Name, Amount) VALUES (@p0, @p1, @p2, @p3, @p4, @p5)"
 
+    ''' <summary>An item line of a voucher without ledgers (stock, physical stock, manufacturing journal): @p0 VouchersID, @p1 ID, @p2 StockItemsID, @p3 Quantity, @p4 Rate, @p5 Amount, @p6 IsDeemedPositive (inward).</summary>
+    Public Const STOCKLINE As String = "INSERT INTO InventoryAllocation (VouchersID, LedgerID, ID, StockItemsID, Quantity, Rate, Amount, IsDeemedPositive) VALUES (@p0, 0, @p1, @p2, @p3, @p4, @p5, @p6)"
+
     ''' <summary>@p0 LedgerID, @p1 VouchersID, @p2 ID, @p3 ReferenceID, @p4 Amount, @p5 batch lines, @p6 accounting lines, @p7 VAT classification, @p8 ReferenceAllocation, @p9 AdditionalCost, @p10 StockItemsID, @p11 Quantity, @p12 Rate.</summary>
     Public Const INVENTORYALLOC As String = "INSERT INTO InventoryAllocation (LedgerID, VouchersID, ID, ReferenceID, Amount, BatchAllocationsCount, AccountingAllocationsCount, VatClassification, ReferenceAllocation, AdditionalCost, StockItemsID, Quantity, Rate) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12)"
 

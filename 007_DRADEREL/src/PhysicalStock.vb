@@ -41,14 +41,38 @@ Public Class PhysicalStock
     End Function
     ''' <summary>Perform Validation</summary>
     Public Overrides Function IsValid() As Boolean
-
+        Return InternalIsValid()
     End Function
     Public Overrides Sub Save()
-
+        MyBase.Save()
     End Sub
+    ''' <summary>A physical stock entry needs a counted item; the error (ErrorCases name) goes to ErrorMessages.</summary>
     Private Function InternalIsValid() As Boolean
-
+        ErrorMessages = New ArrayList
+        If InventoryEntryList Is Nothing OrElse InventoryEntryList.Count = 0 Then ErrorMessages.Add(BELMEVEL.ErrorCases.NoInventoryAllocation.ToString())
+        Return ErrorMessages.Count = 0
     End Function
+    ''' <summary>The counted lines (inward), each with its godown and batch line.</summary>
+    Protected Overrides Function GetStockLinesSQL() As SqlBatch
+        For Each ia As InventoryAllocation In InventoryEntryList
+            ia.IsDeemedPositive = True
+            If ia.List_BatchAllocations.Count = 0 Then
+                For Each ba As BatchAllocation In ia.BatchAllocationList
+                    ia.List_BatchAllocations.Add(ba)
+                Next
+            End If
+        Next
+        Return StockLines.GetSQL(ID, InventoryEntryList)
+    End Function
+    Protected Overrides Sub LoadStockLines(ByVal vouchersID As Integer)
+        InventoryEntryList = New ObjectList(Of InventoryAllocation)
+        For Each ia As InventoryAllocation In StockLines.Load(vouchersID)
+            For Each ba As BatchAllocation In ia.List_BatchAllocations
+                ia.BatchAllocationList.Add(ba)
+            Next
+            InventoryEntryList.Add(ia)
+        Next
+    End Sub
     Private Sub StoreCurrencyValues()
     End Sub
 #End Region

@@ -76,14 +76,26 @@ Public Class StockJournal
     End Function
     ''' <summary>Perform Validation</summary>
     Public Overrides Function IsValid() As Boolean
-
+        Return InternalIsValid()
     End Function
+    ''' <summary>The journal's amount is the total of its destination (inward) lines.</summary>
     Public Overrides Sub Save()
-
+        Amount = InventoryAllocations.Where(Function(ia) ia.IsDeemedPositive).Sum(Function(ia) ia.Amount)
+        MyBase.Save()
     End Sub
+    ''' <summary>A journal needs an item line; the error (ErrorCases name) goes to ErrorMessages.</summary>
     Private Function InternalIsValid() As Boolean
-
+        ErrorMessages = New ArrayList
+        If InventoryAllocations.Count = 0 Then ErrorMessages.Add(BELMEVEL.ErrorCases.NoInventoryAllocation.ToString())
+        Return ErrorMessages.Count = 0
     End Function
+    ''' <summary>The item lines of both sides, in their order.</summary>
+    Protected Overrides Function GetStockLinesSQL() As SqlBatch
+        Return StockLines.GetSQL(ID, InventoryAllocations)
+    End Function
+    Protected Overrides Sub LoadStockLines(ByVal vouchersID As Integer)
+        InventoryAllocations.AddRange(StockLines.Load(vouchersID))
+    End Sub
     Private Sub StoreCurrencyValues()
     End Sub
 #End Region

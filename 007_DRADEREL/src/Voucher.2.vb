@@ -1812,6 +1812,7 @@ Public Class Voucher
             aa.LoadAllocations(id)
             v.GetAccountingAllocations().Add(aa)
         Next
+        v.LoadStockLines(id)
         v.EndUpdate()
         Return v
     End Function
@@ -2217,8 +2218,17 @@ Public Overrides Sub Delete() Implements IVoucher.Delete
         For Each aa As AccountingAllocation In GetAccountingAllocations()
             aa.ParentVoucher = Me
         Next
-        Return sql + aAccountingAllocations.GetSQLString()
+        Return sql + aAccountingAllocations.GetSQLString() + GetStockLinesSQL()
     End Function
+
+    ''' <summary>The save batch of the voucher's item lines that belong to no ledger (none here; the stock vouchers add theirs).</summary>
+    Protected Overridable Function GetStockLinesSQL() As SqlBatch
+        Return New SqlBatch
+    End Function
+
+    ''' <summary>Reads the voucher's item lines that belong to no ledger (the stock vouchers read theirs).</summary>
+    Protected Overridable Sub LoadStockLines(ByVal vouchersID As Integer)
+    End Sub
 
     ''' <summary>
     ''' Deletes the voucher's lines and its Vouchers row in one transaction; True when done.

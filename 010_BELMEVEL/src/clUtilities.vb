@@ -220,7 +220,44 @@ Friend Class WindowFactory
     ''' variables if the updated values are needed afterwards.
     ''' </summary>
     Friend Shared Sub LoadVoucherEntry(ByRef VoucherTypeName As String, ByRef VoucherTypeAbbr As String, ByRef VoucherTypeID As Integer, ByRef IsInvoice As Boolean, ByRef SortPosition As Integer, ByVal IsAccountingMode As Boolean, Optional ByVal useManufacturingExcise As Boolean = False, Optional ByVal userAbbr As [String] = "")
-        Dim frm As New BELMEVEL.Transaction.frmVoucher(VoucherTypeID, False) With {.Text = VoucherTypeName}
+        Dim kind As Object = New DBMisc().ExecuteQueryReturnField("SELECT p.Primary_VoucherType FROM VoucherType t INNER JOIN tblPrimaryVoucherType p ON p.PkPrimaryID = t.TypeOfVoucher WHERE t.VoucherType_Id = @p0", VoucherTypeID)
+        Dim kindName As String = If(kind Is Nothing OrElse IsDBNull(kind), String.Empty, CStr(kind))
+        Dim abbrField As Reflection.FieldInfo = GetType(Global.BELMEVEL.VoucherType.Abbr).GetField(kindName.Replace(" ", "_"))
+        If abbrField IsNot Nothing Then VoucherTypeAbbr = CStr(abbrField.GetValue(Nothing))
+        Dim frm As Form
+        Select Case kindName
+            Case "Stock Journal" : frm = New BELMEVEL.Transaction.frmStockJournal(VoucherTypeAbbr, VoucherTypeID)
+            Case "Physical Stock" : frm = New BELMEVEL.Transaction.frmPhysicalStock(VoucherTypeAbbr, VoucherTypeID)
+            Case "Manufacturing Journal" : frm = New BELMEVEL.Transaction.frmManufacturingJournal(VoucherTypeAbbr, VoucherTypeID)
+            Case Else : frm = New BELMEVEL.Transaction.frmVoucher(VoucherTypeID, False)
+        End Select
+        frm.Text = VoucherTypeName
+        frm.MdiParent = UI.MDIMain.DefInstance
+        frm.Show()
+    End Sub
+
+    ''' <summary>The voucher windows that no voucher type's kind opens, as the vouchers gallery lists them.</summary>
+    Friend Shared ReadOnly VoucherWindows As String() = {"POS Invoice", "Physical Stock Worksheet", "Process Journal", "Manufacturing Order", "Commission Journal", "Excise Payment", "Quick Payments", "Additional Cost of Purchase", "Recurring Vouchers"}
+
+    ''' <summary>
+    ''' Opens one of VoucherWindows in the main window, on the first voucher type of the kind it
+    ''' enters (POS on sales, process journal on stock journal, manufacturing order on
+    ''' manufacturing journal).
+    ''' </summary>
+    Friend Shared Sub LoadVoucherWindow(ByVal name As String)
+        Dim firstOfKind As Func(Of Integer, Integer) = Function(k) CInt(New DBMisc().ExecuteQueryReturnField("SELECT ISNULL(MIN(VoucherType_Id), 0) FROM VoucherType WHERE TypeOfVoucher = @p0", k))
+        Dim frm As Form = Nothing
+        Select Case name
+            Case "POS Invoice" : frm = New BELMEVEL.Transaction.frmPOS(Global.BELMEVEL.VoucherType.Abbr.Sales, firstOfKind(20))
+            Case "Physical Stock Worksheet" : frm = New BELMEVEL.Transaction.frmPhysicalStockWorksheet()
+            Case "Process Journal" : frm = New BELMEVEL.Transaction.frmProcessJournal(Global.BELMEVEL.VoucherType.Abbr.Stock_Journal, firstOfKind(23))
+            Case "Manufacturing Order" : frm = New BELMEVEL.Transaction.frmManufacturingProcessOrder(Global.BELMEVEL.VoucherType.Abbr.Manufacturing_Journal, firstOfKind(26), False)
+            Case "Commission Journal" : frm = New BELMEVEL.Transaction.frmCommissionJournal("frmCommissionJournal")
+            Case "Excise Payment" : frm = New BELMEVEL.Transaction.frmExcisePymtRcptNew(Global.BELMEVEL.VoucherType.Abbr.Payment, False)
+            Case "Quick Payments" : frm = New BELMEVEL.Transaction.frmQuickPayments("frmQuickPayments")
+            Case "Additional Cost of Purchase" : frm = New BELMEVEL.Transaction.frmAdditionalCostOfPurchase("frmAdditionalCostOfPurchase")
+            Case "Recurring Vouchers" : frm = New BELMEVEL.Transaction.frmRecurr()
+        End Select
         frm.MdiParent = UI.MDIMain.DefInstance
         frm.Show()
     End Sub

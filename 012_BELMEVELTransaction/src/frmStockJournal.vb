@@ -74,7 +74,8 @@ Partial Public Class frmStockJournal
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call
-
+        VouchersID = iVouchersID
+        IsMemorizedEntry = bMemorizedDocument
     End Sub
 
     Sub New(ByVal iVouchersID As Integer)
@@ -82,7 +83,7 @@ Partial Public Class frmStockJournal
     End Sub
 
     Sub New(ByVal laVoucherTypeAbbr As String, ByVal laVoucherTypeID As Integer)
-
+        MyBase.New(laVoucherTypeAbbr, laVoucherTypeID)
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
         ' Add any initialization after the InitializeComponent() call
@@ -90,12 +91,8 @@ Partial Public Class frmStockJournal
     End Sub
 
     Sub New(ByVal laVoucherTypeAbbr As String, ByVal laVoucherTypeID As Integer, ByVal voucherDate As Date)
-
-        ' This call is required by the Windows Form Designer.
-        InitializeComponent()
-
-        ' Add any initialization after the InitializeComponent() call
-
+        Me.New(laVoucherTypeAbbr, laVoucherTypeID)
+        mVoucherDate = voucherDate
     End Sub
 
 #End Region
@@ -497,12 +494,121 @@ Partial Public Class frmStockJournal
     Private Sub grd_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs, ByVal drow As Integer)
 
     End Sub
+    ''' <summary>
+    ''' Lays the grid out empty: item, godown, batch, dates, quantity and amount columns, the header
+    ''' rows above iStartRow hidden, one free item row and the amount row (V_AMOUNTROW) below it.
+    ''' The voucher-class layout adds nothing (no classes are kept).
+    ''' </summary>
     Private Sub GridLoad(ByRef GrdName As GridExtensions.DataEntryGrid, ByVal IsVoucherClass As Boolean)
-
+        If IsVoucherClass Then Return
+        With GrdName
+            .RowCount = 0
+            .ColCount = eCol.Amount
+            .RowCount = iStartRow + 1
+            .SetColVisible(eCol.Hidden, False)
+            .SetHeaderName(eCol.ProductName, "Name of Item")
+            .SetHeaderName(eCol.Godown, "Godown")
+            .SetHeaderName(eCol.Batch, "Batch")
+            .SetHeaderName(eCol.MfgDate, "Mfg Date")
+            .SetHeaderName(eCol.ExpiryDate, "Expiry")
+            .SetHeaderName(eCol.Quantity, "Quantity")
+            .SetHeaderName(eCol.Amount, "Amount")
+            .SetColumnWidth(eCol.ProductName, 140)
+            .SetColumnFormat(eCol.Amount, "N2")
+            For r As Integer = 1 To iStartRow - 1
+                .Rows.Hidden(r) = True
+            Next
+            .Item(.RowCount, eCol.Hidden).Text = V_AMOUNTROW
+            For c As Integer = eCol.ProductName To eCol.Amount
+                .Item(.RowCount, c).ReadOnly = True
+            Next
+        End With
     End Sub
+    ''' <summary>Shows the journal's item lines: the source (consumed) ones in grd1, the destination (produced) ones in grd2.</summary>
     Private Sub GridLoad3()
-
+        GridLoad(grd1, False)
+        GridLoad(grd2, False)
+        For Each IA As InventoryAllocation In StockJournal.InventoryAllocations
+            If String.IsNullOrEmpty(IA.Code) Then IA.Code = CStr(StockJournal.InventoryAllocations.IndexOf(IA) + 1)
+            Dim grd As GridExtensions.DataEntryGrid = GetGrid(Not IA.IsDeemedPositive)
+            Dim row As Integer = grd.RowCount - 1
+            grd.Rows.Insert(grd.RowCount)
+            grd.Item(row, eCol.Hidden).Text = IA.Code
+            grd.Item(row, eCol.ProductName).Text = IA.StockItemName
+            If IA.BatchAllocations.Count > 0 Then
+                grd.Item(row, eCol.Godown).Text = IA.BatchAllocations(0).GodownName
+                grd.Item(row, eCol.Batch).Text = IA.BatchAllocations(0).BatchName
+            End If
+            grd.Item(row, eCol.Quantity).Text = IA.ActualQty.ToString("0.".PadRight(GetQtyDecimalPlace() + 2, "#"c))
+            grd.Item(row, eCol.Amount).Text = IA.Amount.ToString("0.00")
+        Next
     End Sub
+
+    ''' <summary>
+    ''' Takes what was typed into a cell of an item row into the row's line: an item of that name
+    ''' (a new line of the grid's side: grd2 lines are inward), its godown, batch, quantity and
+    ''' amount (the rate is amount / quantity); a new line gets a free row below it. False (and a
+    ''' note) for an unknown item or godown, or a quantity or amount that is no number.
+    ''' </summary>
+    Private Function ValidateLine(ByVal grd As GridExtensions.DataEntryGrid, ByVal row As Integer, ByVal col As Integer, ByVal value As String) As Boolean
+        If row < iStartRow OrElse grd.Item(row, eCol.Hidden).Text = V_AMOUNTROW Then Return False
+        value = value.Trim
+        Dim IA As InventoryAllocation = StockJournal.InventoryAllocations.Item(grd.Item(row, eCol.Hidden).Text)
+        If IA Is Nothing AndAlso col <> eCol.ProductName Then Return value = String.Empty
+        Select Case col
+            Case eCol.ProductName
+                If value = String.Empty Then
+                    If IA IsNot Nothing Then StockJournal.InventoryAllocations.Remove(IA)
+                    grd.Item(row, eCol.Hidden).Text = String.Empty
+                    Return True
+                End If
+                Dim found As DataRow() = dtItemName.Select("Name = '" & value.Replace("'", "''") & "'")
+                If found.Length = 0 Then
+                    grd.Notify(Text, Messages.E_NoSuchStockItem, row, col)
+                    Return False
+                End If
+                If IA Is Nothing Then
+                    IA = New InventoryAllocation With {.Code = CStr(GetNewBatchID()), .IsDeemedPositive = grd Is grd2}
+                    IA.List_BatchAllocations.Add(New BatchAllocation With {.BatchName = DRADEREL.CConst_DefaultPrimaryBatchname})
+                    StockJournal.InventoryAllocations.Add(IA)
+                    grd.Item(row, eCol.Hidden).Text = IA.Code
+                    If row = grd.RowCount - 1 Then grd.Rows.Insert(grd.RowCount)
+                End If
+                IA.StockItem = New StockItemInfo With {.ID = CInt(found(0)("ID")), .Name = CStr(found(0)("Name"))}
+                IA.StockItemID = IA.StockItem.ID
+                IA.StockItemName = IA.StockItem.Name
+            Case eCol.Godown
+                Dim found As DataRow() = CType(Cbo_GodownList.DataSource, DataTable).Select("ID <> 0 AND Name = '" & value.Replace("'", "''") & "'")
+                If found.Length = 0 AndAlso value <> String.Empty Then
+                    grd.Notify(Text, Messages.E_NoSuchGodown, row, col)
+                    Return False
+                End If
+                IA.Godown = If(found.Length = 0, Nothing, New GodownInfo(CInt(found(0)("ID")), CStr(found(0)("Name"))))
+                IA.BatchAllocations(0).GodownName = If(IA.Godown Is Nothing, Nothing, IA.Godown.Name)
+            Case eCol.Batch
+                IA.BatchAllocations(0).BatchName = If(value = String.Empty, DRADEREL.CConst_DefaultPrimaryBatchname, value)
+            Case eCol.Quantity, eCol.Amount
+                If value <> String.Empty AndAlso Not IsNumeric(value) Then
+                    grd.Notify(Text, If(col = eCol.Quantity, "Stock Item Quantity", "Amount") & MessageNotNumeric, row, col)
+                    Return False
+                End If
+                grd.SetText(row, col, value)
+                With IA
+                    .ActualQty = grd.GetDecimal(row, eCol.Quantity)
+                    .BilledQuantity = .ActualQty
+                    .Quantity = .ActualQty
+                    .Amount = grd.GetDecimal(row, eCol.Amount)
+                    .Rate = If(.ActualQty = 0, 0, Math.Round(.Amount / .ActualQty, 2))
+                    .BatchAllocations(0).Quantity = .ActualQty
+                    .BatchAllocations(0).ActualQuantity = .ActualQty
+                    .BatchAllocations(0).Amount = .Amount
+                    .BatchAllocations(0).Rate = .Rate
+                End With
+                RefreshTransactionPL()
+        End Select
+        Document.IsSaved = False
+        Return True
+    End Function
 
     Private Sub GridTotal(ByVal GrdName As GridExtensions.DataEntryGrid)
 
@@ -526,8 +632,20 @@ Partial Public Class frmStockJournal
 
     End Sub
 
+    ''' <summary>Shows the saved journal with this ID (0: a new one of the screen's voucher type, numbered and dated).</summary>
     Protected Overrides Sub LoadVoucher(ByVal iVoucherId As Integer)
-
+        MyBase.LoadVoucher(iVoucherId)
+        StockJournal = If(iVoucherId = 0, New StockJournal With {.VoucherTypeID = VoucherTypeID, .VoucherDate = If(mVoucherDate = Nothing, Today, mVoucherDate)}, CType(DRADEREL.Voucher.GetVoucher(iVoucherId), StockJournal))
+        Document = StockJournal
+        VoucherTypeID = StockJournal.VoucherTypeID
+        DTP_VoucherDate.Value = StockJournal.VoucherDate
+        If iVoucherId = 0 Then GetVoucherNumber(True) Else txtVoucherNo.Text = If(StockJournal.VoucherNumber, String.Empty)
+        txt_ReferenceNo.Text = If(CType(StockJournal, DRADEREL.Voucher).Reference, String.Empty)
+        chkOptional.Checked = StockJournal.IsOptional
+        chkPostDated.Checked = StockJournal.IsPostDated
+        FillVouchersDetails()
+        RefreshTransactionPL()
+        StockJournal.IsSaved = iVoucherId <> 0
     End Sub
 
     Protected Overrides Sub Memorize()
@@ -576,6 +694,26 @@ Partial Public Class frmStockJournal
 
         RefreshTransactionPL()
 
+        ' The header goes into the journal, which saves itself with its lines (007 StockJournal);
+        ' lines without an item are dropped. A refused journal shows the reason and stays on screen.
+        With StockJournal
+            .VoucherTypeID = VoucherTypeID
+            .VoucherDate = DTP_VoucherDate.Value
+            .VoucherNumber = txtVoucherNo.Text
+            CType(StockJournal, DRADEREL.Voucher).Reference = txt_ReferenceNo.Text
+            .IsOptional = chkOptional.Checked
+            .IsPostDated = chkPostDated.Checked
+            .InventoryAllocations.RemoveAll(Function(ia) ia.StockItem Is Nothing)
+        End With
+        Try
+            StockJournal.Save()
+            StockJournal.IsSaved = True
+            OnMasterSave(New BELMEVEL.MasterSaveEventArgs With {.VouchersID = StockJournal.ID, .Success = True})
+            LoadVoucher(0)
+        Catch ex As ApplicationException
+            ShowErrorMsgBox(ex.Message)
+        End Try
+        bWhileSaving = False
 
         ' Removing before adding leaves exactly one subscription, even if the handler was already
         ' attached.
@@ -905,8 +1043,30 @@ Partial Public Class frmStockJournal
 
 #Region "    Control Events "
 
+    ''' <summary>
+    ''' Fills the item list, the godowns (Not Applicable first) and the voucher classes (Not
+    ''' Applicable: none are kept), lays the grids out and shows the voucher (VouchersID, 0: new).
+    ''' </summary>
     Private Sub frmStockJournal_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
+        dtItemName = GetStockItemDataTable()
+        Dim godowns As DataTable = PrepareGodownBatchtable7(False, False, 0)
+        godowns.Rows.InsertAt(godowns.NewRow(), 0)
+        godowns.Rows(0)("ID") = 0
+        godowns.Rows(0)("Name") = CConst_NotApplicable
+        Cbo_GodownList.DisplayMember = "Name"
+        Cbo_GodownList.ValueMember = "ID"
+        Cbo_GodownList.DataSource = godowns
+        Dim classes As New DataTable
+        classes.Columns.Add("ID", GetType(Integer))
+        classes.Columns.Add("Name", GetType(String))
+        classes.Columns.Add("CurrencySetting", GetType(String))
+        classes.Rows.Add(0, CConst_NotApplicable, String.Empty)
+        Cbo_VoucherClass.DisplayMember = "Name"
+        Cbo_VoucherClass.ValueMember = "ID"
+        Cbo_VoucherClass.DataSource = classes
+        lbl_VoucherTypeName.Text = Text
+        BeforeLoad(If(mVoucherDate = Nothing, Today, mVoucherDate))
+        LoadVoucher(VouchersID)
     End Sub
 
     Private Sub Cbo_GodownList_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Cbo_GodownList.KeyDown
@@ -915,7 +1075,7 @@ Partial Public Class frmStockJournal
 
     End Sub
     Private Sub Cbo_GodownList_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Cbo_GodownList.Leave
-        Dim li As ListItem
+        Dim li As DataRow
 
         Static bentered As Boolean
         If bentered Then Return
@@ -928,13 +1088,13 @@ Partial Public Class frmStockJournal
             Return
         End If
 
-        li = Cbo_GodownList.SelectedItem
+        li = CType(Cbo_GodownList.SelectedItem, DataRowView).Row
         ' Creating a new godown object marks the document unsaved. Changing an existing godown in
         ' place does not.
         If StockJournal.Godown IsNot Nothing Then
-            StockJournal.Godown.Change(CInt(li.Value), CStr(li.Text))
+            StockJournal.Godown.Change(CInt(li("ID")), CStr(li("Name")))
         Else
-            StockJournal.Godown = New DRADEREL.Godown(CInt(li.Value), CStr(li.Text))
+            StockJournal.Godown = New DRADEREL.Godown(CInt(li("ID")), CStr(li("Name")))
             Document.IsSaved = False
         End If
 
@@ -984,6 +1144,7 @@ Partial Public Class frmStockJournal
 
         For Each IA As InventoryAllocation In IAList
 
+            If IA.Godown Is Nothing Then Continue For
             sGodownID = IA.Godown.Code
 
             ' If any allocation already uses the chosen godown, the choice is cancelled. The item
@@ -1255,103 +1416,16 @@ Partial Public Class frmStockJournal
 
         IsEdited = True
     End Sub
-    Private Sub grd1_ValidateCell1(ByRef rowIndex As Int32, ByRef colIndex As Int32, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean)
-        Dim Rate As Decimal
-        Dim Amount As Decimal
-        Dim Qty As Decimal
-        Dim iLastRowIndex As Int32
-        Dim IA As InventoryAllocation
-        Dim sCode As String
-        Dim Msg As String = String.Empty
-        Dim grddecimal As Decimal = GetQtyDecimalPlace(CType(StockJournal, IGodownInfo))
-
-        Const grdStockJournal As Boolean = True
-
+    ''' <summary>A cell of a source (consumed) row: the row's line takes the value (ValidateLine); a refused value keeps the cell in edit.</summary>
+    Private Sub grd1_ValidateCell1(ByRef rowIndex As Int32, ByRef colIndex As Int32, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean) Handles grd1.ValidateCell
         ' While the form is inactive, cell validation does nothing.
         If Me.InActive Then Exit Sub
-
-        Select Case colIndex
-            Case eCol.ProductName
-
-                Cancel = Not ValidateGrid(rowIndex, colIndex, value, 0, grdStockJournal)
-
-            Case CInt(STK_JRNL.Quantity)
-                iLastRowIndex = grd1.RowCount
-
-                sCode = Me.grd1.Item(eCol.Hidden).Text
-
-                IA = StockJournal.InventoryAllocations.Item(sCode)
-                ' The allocation is taken from the code in grd1's current Hidden cell. Stock is
-                ' checked against the absolute actual quantity, so -5 is checked as 5.
-                ValidateStock("", False, IA.StockItem, Math.Abs(IA.ActualQty), IA)
-
-            Case CInt(STK_JRNL.Rate)
-
-                Rate = CDec(value)
-                Amount = Qty * Rate
-                Me.grd2.Item(rowIndex, STK_JRNL.Rate).Text = CStr(CDec(Rate))
-                Cancel = True
-
-            Case CInt(STK_JRNL.Amount)
-
-                Amount = CDec(value)
-                Rate = Math.Round(Amount / Qty, 2)
-                Me.grd1.Item(rowIndex, STK_JRNL.Amount).Text = CStr(CDec(Amount))
-
-                Cancel = True
-
-        End Select
+        Cancel = Not ValidateLine(grd1, rowIndex, colIndex, value)
     End Sub
-    Private Sub grd2_ValidateCell(ByRef rowIndex As Int32, ByRef colIndex As Int32, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean)
-        Dim TempDecimal As Decimal
-        Dim Rate As Decimal
-        Dim Amount As Decimal
-        Dim Qty As Decimal
-        Dim IA As InventoryAllocation
-        Dim BA As BatchAllocation
+    ''' <summary>A cell of a destination (produced) row, as grd1_ValidateCell1.</summary>
+    Private Sub grd2_ValidateCell(ByRef rowIndex As Int32, ByRef colIndex As Int32, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean) Handles grd2.ValidateCell
         If Me.InActive Then Exit Sub
-
-        Dim grddecimal As Integer = GetQtyDecimalPlace(CType(StockJournal, IGodownInfo))
-        Select Case colIndex
-            Case CInt(STK_JRNL.Quantity)
-
-                If CStr(Me.grd2.Item(rowIndex, CInt(STK_JRNL.Quantity)).Tag) = String.Empty OrElse CStr(Me.grd2.Item(rowIndex, CInt(STK_JRNL.Quantity)).Text) = String.Empty Then
-                    ' An empty quantity defaults to the stock item's MultiplicationFactor, kept in
-                    ' the Tag. It is shown rounded to the quantity decimal places, so a factor of
-                    ' 1.2345 with 2 places shows 1.23. Column 0's Tag indexes the allocation and
-                    ' column 1's Tag indexes the batch.
-                    Me.grd2.Item(rowIndex, CInt(STK_JRNL.Quantity)).Tag = Me.StockJournal.InventoryAllocations(CInt(Me.grd2.Item(rowIndex, 0).Tag)).StockItem.MultiplicationFactor
-                    Me.grd2.Item(rowIndex, CInt(STK_JRNL.Quantity)).Text = CStr(Math.Round(CDec(Me.grd2.Item(rowIndex, CInt(STK_JRNL.Quantity)).Tag), grddecimal))
-                Else
-                    Dim InvAllocation As InventoryAllocation
-                    Dim BatchAllocation As BatchAllocation
-
-                    InvAllocation = CType(StockJournal.InventoryAllocations(CInt(Me.grd2.Item(rowIndex, 0).Tag)), InventoryAllocation)
-                    BatchAllocation = CType(InvAllocation.BatchAllocations(CInt(Me.grd2.Item(rowIndex, 1).Tag)), BatchAllocation)
-
-
-                End If
-
-            Case CInt(STK_JRNL.Rate)
-                Cancel = Not ValidateGrid(rowIndex, colIndex, value, 0, False)
-
-                Rate = CDec(value)
-                Amount = Qty * Rate
-                Me.grd2.Item(rowIndex, STK_JRNL.Rate).Text = CStr(CDec(Amount))
-                Me.grd2.Item(rowIndex, STK_JRNL.Rate).Text = CStr(CDec(Rate))
-
-
-            Case CInt(STK_JRNL.Amount)
-                Cancel = Not ValidateGrid(rowIndex, colIndex, value, 0, False)
-
-                Amount = CDec(value)
-                Rate = Math.Round(Amount / Qty, 2)
-                Me.grd2.Item(rowIndex, STK_JRNL.Amount).Text = CStr(CDec(Amount))
-
-
-        End Select
-
-
+        Cancel = Not ValidateLine(grd2, rowIndex, colIndex, value)
     End Sub
     Private Sub grd3_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grd3.KeyDown
 
@@ -1439,6 +1513,8 @@ Partial Public Class frmStockJournal
     ''' <summary>Texts of the stock journal's messages.</summary>
     Private NotInheritable Class Messages
         Public Const E_NeedStockItem As String = "Select a stock item first."
+        Public Const E_NoSuchStockItem As String = "No stock item of that name."
+        Public Const E_NoSuchGodown As String = "No godown of that name."
     End Class
 
     Private Const MsgBoxPrompt_RegExp_VoucherNo As String = "The voucher number may hold only letters, digits, '/', '-' and '.'."
@@ -1453,6 +1529,8 @@ Partial Public Class frmStockJournal
     ''' <summary>Set while the quantity is written back from the rate, so the cell handlers do not recompute.</summary>
     Private aransa As Boolean
     Private mNewBatchID As Integer
+    ''' <summary>The date a new voucher takes (Nothing: today).</summary>
+    Private mVoucherDate As Date
     Private mLastActivity As Date
     ''' <summary>The texts of grd1's current row before an allocation screen opens (BackUPValues).</summary>
     Private mBackup As String()
@@ -1552,7 +1630,7 @@ Partial Public Class frmStockJournal
         If bNew OrElse String.IsNullOrEmpty(Document.VoucherNumber) Then
             Document.VoucherNumber = GetNewVoucherNumber(DTP_VoucherDate.Value, Document.VoucherTypeID)
         End If
-        txtVoucherNo.Text = Document.VoucherNumber
+        txtVoucherNo.Text = If(Document.VoucherNumber, String.Empty)
     End Sub
 
     Private Function MatchRegex(ByVal prompt As String, ByVal pattern As String, ByVal text As String) As Boolean

@@ -1482,3 +1482,8 @@ INSERT INTO VoucherTypes (VoucherTypesID, VoucherTypesAbbr, Name) VALUES
  (24, 'Jrnl', 'TDS Journal'), (25, 'Pymt', 'TDS Payment'), (26, 'Stk Jrnl', 'Manufacturing Journal')
 SET IDENTITY_INSERT VoucherTypes OFF
 GO
+-- w15 (012 the other voucher windows: stock, manufacturing and physical stock journals, POS, commission,
+-- excise, quick payments, additional cost, recurring vouchers): the item lines of a voucher without ledgers
+-- (007 StockLines: InventoryAllocation under ledger 0) keep their side, 1 for a destination / inward line.
+ALTER TABLE InventoryAllocation ADD IsDeemedPositive bit NULL
+GO

@@ -13,12 +13,15 @@ Namespace UI
 
         Private WithEvents lvVouchers As New ListView With {.Dock = DockStyle.Fill, .View = View.List, .MultiSelect = False}
 
-        ''' <summary>Lists the company's voucher types (VoucherType rows).</summary>
+        ''' <summary>Lists the company's voucher types (VoucherType rows), then the voucher windows no type's kind opens.</summary>
         Public Sub New()
             Text = "Transactions"
             Controls.Add(lvVouchers)
             For Each row As DataRow In New DBHelper().GetDataTable("VoucherType").Rows
                 lvVouchers.Items.Add(New ListViewItem(CStr(row("Name"))) With {.Tag = row("VoucherType_Id")})
+            Next
+            For Each name As String In WindowFactory.VoucherWindows
+                lvVouchers.Items.Add(New ListViewItem(name) With {.Tag = name})
             Next
         End Sub
 
@@ -26,6 +29,10 @@ Namespace UI
         Private Sub lvVouchers_ItemActivate(ByVal sender As Object, ByVal e As EventArgs) Handles lvVouchers.ItemActivate
             If lvVouchers.SelectedItems.Count = 0 Then Exit Sub
             With lvVouchers.SelectedItems(0)
+                If TypeOf .Tag Is String Then
+                    WindowFactory.LoadVoucherWindow(.Text)
+                    Exit Sub
+                End If
                 WindowFactory.LoadVoucherEntry(.Text, "", CInt(.Tag), False, .Index, True)
             End With
         End Sub

@@ -1,0 +1,116 @@
+Imports System.Data
+Imports System.Reflection
+Imports BELMEVEL
+Imports BELMEVEL.UI
+
+''' <summary>The voucher windows other than the accounting voucher window (012), opened from the vouchers gallery (Alt+T).</summary>
+<Collection("Company")>
+Public Class OtherVoucherWindowsTests
+    Private ReadOnly db As CompanyDatabaseFixture
+
+    Public Sub New(ByVal fixture As CompanyDatabaseFixture)
+        db = fixture
+    End Sub
+
+    ''' <summary>The texts of the modal dialogs that opened during the test (each closed at once).</summary>
+    Private ReadOnly Dialogs As New List(Of String)
+
+    ''' <summary>Runs test with the company open in the main window; a modal dialog is noted in Dialogs and closed.</summary>
+    Private Sub WithMain(ByVal test As Action(Of MDIMain))
+        Dim companies As New BELMEVEL.CompanyCollection
+        companies.OpenCompany("HomeCo", True)
+        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
+        Dim main As MDIMain = MDIMain.DefInstance
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim d As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
+                               If d Is Nothing Then Return
+                               Dialogs.Add(String.Join(" ", d.Controls.Cast(Of Control)().Select(Function(c) c.Text)) & " " & d.Text)
+                               d.Close()
+                           End Sub
+        Try
+            t.Start()
+            main.Show()
+            Application.DoEvents()
+            test(main)
+        Finally
+            t.Dispose()
+            main.Hide()
+            main.Dispose()
+            Singleton.BELMEVELInstance = Nothing
+            companies.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>Double-clicks the gallery's entry (Alt+T) and gives the window it opened.</summary>
+    Friend Shared Function OpenFromGallery(ByVal main As MDIMain, ByVal entry As String) As Form
+        Press(main, Keys.Alt Or Keys.T)
+        Dim list As ListView = main.MdiChildren.OfType(Of TransactionForm)().Single().Controls.OfType(Of ListView)().Single()
+        Dim before As Form() = main.MdiChildren
+        list.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = entry).Selected = True
+        GetType(ListView).GetMethod("OnItemActivate", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(list, New Object() {EventArgs.Empty})
+        Return main.MdiChildren.Except(before).Single()
+    End Function
+
+    ''' <summary>Types text into the grid's cell as a user does (edit, type, Enter); False when the grid refused it.</summary>
+    Friend Shared Function Enter(ByVal f As Form, ByVal grid As String, ByVal row As Integer, ByVal col As Integer, ByVal text As String) As Boolean
+        Dim grd As GridExtensions.DataEntryGrid = CType(f.Controls.Find(grid, True).Single(), GridExtensions.DataEntryGrid)
+        grd.CurrentCell.MoveTo(row, col)
+        grd.CurrentCell.StartEdit()
+        grd.Controls.OfType(Of TextBox)().Single().Text = text
+        Return grd.CurrentCell.ConfirmChanges()
+    End Function
+
+    ''' <summary>The texts of the grid's item rows (from row 4) in columns cols, joined by "|", the empty rows left out.</summary>
+    Friend Shared Function Rows(ByVal f As Form, ByVal grid As String, ByVal ParamArray cols() As Integer) As String()
+        Dim grd As GridExtensions.DataEntryGrid = CType(f.Controls.Find(grid, True).Single(), GridExtensions.DataEntryGrid)
+        Return Enumerable.Range(4, grd.RowCount - 3).Select(Function(r) String.Join("|", cols.Select(Function(c) grd(r, c).Text))).Where(Function(t) t.Trim("|"c) <> String.Empty).ToArray()
+    End Function
+
+    Private Shared Sub Click(ByVal f As Form, ByVal button As String)
+        CType(f.Controls.Find(button, True).Single(), Button).PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub AStockJournalMovingAnItemBetweenGodownsIsSavedWithBothLinesAndReopens()
+        db.Execute("HomeCo", "INSERT INTO tblStockItem (Name) VALUES ('Steel Rod')", "INSERT INTO tblGodown (Name) VALUES ('Main Store')", "INSERT INTO tblGodown (Name) VALUES ('Site Store')")
+        WithMain(Sub(main)
+                     Dim f As Form = OpenFromGallery(main, "Stock Journal")
+                     f.Controls.Find("txt_ReferenceNo", True).Single().Text = "MOVE-1"
+                     Assert.False(Enter(f, "grd1", 4, 1, "Copper Rod"))
+                     Assert.True(Enter(f, "grd1", 4, 1, "Steel Rod"))
+                     Enter(f, "grd1", 4, 2, "Main Store")
+                     Enter(f, "grd1", 4, 6, "10")
+                     Enter(f, "grd1", 4, 7, "500")
+                     Enter(f, "grd2", 4, 1, "Steel Rod")
+                     Enter(f, "grd2", 4, 2, "Site Store")
+                     Enter(f, "grd2", 4, 6, "10")
+                     Enter(f, "grd2", 4, 7, "500")
+                     Click(f, "btnSave")
+
+                     Dim lines As String() = db.Query("HomeCo", "SELECT v.EntityType, v.VoucherTypesID, v.Reference, s.Name, b.GodownName, a.Quantity, a.Amount, a.IsDeemedPositive FROM Vouchers v INNER JOIN InventoryAllocation a ON a.VouchersID = v.VouchersID INNER JOIN tblStockItem s ON s.ID = a.StockItemsID INNER JOIN BatchAllocations b ON b.VouchersID = v.VouchersID AND b.InventoryID = a.ID WHERE v.Reference = 'MOVE-1' ORDER BY a.ID").Rows.Cast(Of DataRow)().Select(Function(r) String.Format("{0} {1} {2} {3} {4} {5:0} {6:0} {7}", r(0), r(1), r(2), r(3), r(4), CDec(r(5)), CDec(r(6)), CBool(r(7)))).ToArray()
+                     Assert.Equal(New String() {"StockJournal 23 MOVE-1 Steel Rod Main Store 10 500 False", "StockJournal 23 MOVE-1 Steel Rod Site Store 10 500 True"}, lines)
+
+                     Dim id As Integer = CInt(db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Reference = 'MOVE-1'").Rows(0)(0))
+                     Using reopened As New BELMEVEL.Transaction.frmStockJournal(id)
+                         reopened.Show()
+                         Assert.Equal(New String() {"Steel Rod|Main Store|10|500.00", "|||500.00"}, Rows(reopened, "grd1", 1, 2, 6, 7))
+                         Assert.Equal(New String() {"Steel Rod|Site Store|10|500.00", "|||500.00"}, Rows(reopened, "grd2", 1, 2, 6, 7))
+                         Assert.Equal("MOVE-1", reopened.Controls.Find("txt_ReferenceNo", True).Single().Text)
+                     End Using
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EachVoucherTypeOpensTheWindowOfItsKindAndTheOtherVoucherWindowsOpenByName()
+        WithMain(Sub(main)
+                     Dim opened As New List(Of String)
+                     For Each entry As String In New String() {"Stock Journal", "Physical Stock", "Manufacturing Journal", "Payment", "POS Invoice", "Physical Stock Worksheet", "Process Journal", "Manufacturing Order", "Commission Journal", "Excise Payment", "Quick Payments", "Additional Cost of Purchase", "Recurring Vouchers"}
+                         Dim f As Form = OpenFromGallery(main, entry)
+                         opened.Add(f.GetType().Name)
+                         f.Close()
+                     Next
+                     Assert.Equal(New String() {"frmStockJournal", "frmPhysicalStock", "frmManufacturingJournal", "frmVoucher", "frmPOS", "frmPhysicalStockWorksheet", "frmProcessJournal", "frmManufacturingProcessOrder", "frmCommissionJournal", "frmExcisePymtRcptNew", "frmQuickPayments", "frmAdditionalCostOfPurchase", "frmRecurr"}, opened.ToArray())
+                 End Sub)
+    End Sub
+End Class
