@@ -43,6 +43,7 @@ Public Class InvoiceVoucher
     ''' </summary>
     Public ReadOnly Property LIST_ACCOUNTINGALLOCATIONS() As BELMEVEL.IAccountingAllocations Implements BELMEVEL.IInvoiceVoucher.LIST_ACCOUNTINGALLOCATIONS
         Get
+            Return GetAccountingAllocations()
         End Get
     End Property
     Public ReadOnly Property LIST_INVENTORYALLOCATIONS() As BELMEVEL.IInventoryAllocations Implements BELMEVEL.IInvoiceVoucher.LIST_INVENTORYALLOCATIONS
@@ -207,13 +208,15 @@ Public Class InvoiceVoucher
     End Function
     ''' <summary>Perform Validation</summary>
     Public Overrides Function IsValid() As Boolean
-
+        Return InternalIsValid()
     End Function
     ''' <summary>
     ''' As an override, a call through a Voucher-typed reference lands here, not in the base.
+    ''' The invoice's amount is its debit total.
     ''' </summary>
     Public Overrides Sub Save()
-
+        Amount = GetTotalAmount()
+        MyBase.Save()
     End Sub
 
     ''' <summary>
@@ -221,7 +224,7 @@ Public Class InvoiceVoucher
     ''' they need an InvoiceVoucher reference.
     ''' </summary>
     Public Function GetTotalAmount() As Decimal
-
+        Return LIST_ACCOUNTINGALLOCATIONS.TotalAmount(True)
     End Function
     Public Function GetCommissionCalculationMethod() As Integer
 
@@ -233,8 +236,18 @@ Public Class InvoiceVoucher
     ''' Private, so subclasses cannot reach it, and the same-named methods in PhysicalStock and
     ''' StockJournal are separate copies that must be changed one by one.
     ''' </summary>
+    ''' <summary>
+    ''' An invoice needs two ledgers at least, and its debits must equal its credits; the error
+    ''' (ErrorCases name) goes to ErrorMessages.
+    ''' </summary>
     Private Function InternalIsValid() As Boolean
-
+        ErrorMessages = New ArrayList
+        If LIST_ACCOUNTINGALLOCATIONS.Count < 2 Then
+            ErrorMessages.Add(BELMEVEL.ErrorCases.AtleastTwoLedgersShouldExistInAnEntry.ToString())
+        ElseIf LIST_ACCOUNTINGALLOCATIONS.TotalAmount(True) <> LIST_ACCOUNTINGALLOCATIONS.TotalAmount(False) Then
+            ErrorMessages.Add(BELMEVEL.ErrorCases.VoucherTotalsDoNotMatch.ToString())
+        End If
+        Return ErrorMessages.Count = 0
     End Function
     Private Sub StoreCurrencyValues()
     End Sub

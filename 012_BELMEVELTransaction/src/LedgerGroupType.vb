@@ -1,4 +1,5 @@
-''' <summary>Guess: kinds of ledger group the POS screen looks ledgers up by.</summary>
+''' <summary>The account groups the POS screen looks ledgers up by ([Group].GroupID, as 013 General1.GroupPositionIndex numbers them).</summary>
 Public Enum LedgerGroupType
-    Duties_Taxes = 10
+    Duties_Taxes = 140
+    Sales_Accounts = 230
 End Enum

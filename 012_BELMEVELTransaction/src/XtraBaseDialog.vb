@@ -3,7 +3,7 @@
 ''' event): adds the parts the dialogs' designers lay out and fill, a master selector
 ''' (cmb_Master / txt_Master) over a tab control with two pages, and a footer panel above a status
 ''' bar with two panels. The tab control and the master selector stay hidden until a dialog
-''' shows them.
+''' shows them. The footer holds Accept (AcceptData: the Accept event, then OK) and Cancel.
 ''' </summary>
 Public Class XtraBaseDialog
     Inherits BaseDialog
@@ -18,6 +18,8 @@ Public Class XtraBaseDialog
     Protected StatusBar1 As StatusBar
     Protected StatusBarPanel1 As StatusBarPanel
     Protected StatusBarPanel2 As StatusBarPanel
+    Protected WithEvents btnAccept As Button
+    Protected WithEvents btnQuit As Button
 
     ''' <summary>The dialog's parameter object (each dialog reads it as its own Param type).</summary>
     Public Property Parameters() As Object
@@ -30,7 +32,11 @@ Public Class XtraBaseDialog
         XTraTabControl1.TabPages.AddRange(New TabPage() {XTraTabPage1, XTraTabPage2})
         cmb_Master = New ComboBox With {.Name = "cmb_Master", .Dock = DockStyle.Top, .Visible = False}
         txt_Master = New TextBox With {.Name = "txt_Master", .Dock = DockStyle.Top, .Visible = False}
-        pnl_Footer = New Panel With {.Name = "pnl_Footer", .Dock = DockStyle.Bottom, .Height = 24}
+        pnl_Footer = New Panel With {.Name = "pnl_Footer", .Dock = DockStyle.Bottom, .Height = 28}
+        btnQuit = New Button With {.Name = "btnQuit", .Text = "Cancel", .Dock = DockStyle.Right, .DialogResult = DialogResult.Cancel}
+        btnAccept = New Button With {.Name = "btnAccept", .Text = "&Accept", .Dock = DockStyle.Right}
+        pnl_Footer.Controls.AddRange(New Control() {btnAccept, btnQuit})
+        CancelButton = btnQuit
         StatusBarPanel1 = New StatusBarPanel With {.Name = "StatusBarPanel1", .AutoSize = StatusBarPanelAutoSize.Spring}
         StatusBarPanel2 = New StatusBarPanel With {.Name = "StatusBarPanel2"}
         StatusBar1 = New StatusBar With {.Name = "StatusBar1", .ShowPanels = True}
@@ -40,6 +46,10 @@ Public Class XtraBaseDialog
         Controls.Add(cmb_Master)
         Controls.Add(pnl_Footer)
         Controls.Add(StatusBar1)
+    End Sub
+
+    Private Sub btnAccept_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnAccept.Click
+        AcceptData()
     End Sub
 
     Private Function ShowDialogAsBaseDialog() As DialogResult Implements IBaseDialog.ShowDialog

@@ -37,6 +37,8 @@ Partial Public Class frmPOS
     Private voucher_date As Date
     Private voucher_id As Integer
     Private isLoading As Boolean
+    ''' <summary>The item line of each item row of grd.</summary>
+    Private ReadOnly mItems As New Dictionary(Of Integer, InventoryAllocation)
 
     ''' <summary>Guess: labels of the base currency and the tax ledger detail panel the screen shows (not placed by the designer).</summary>
     Private lbl_Base_Val As New Label
@@ -61,7 +63,7 @@ Partial Public Class frmPOS
 
     ''' <summary>Whether a ledger of that name exists under groups of the type.</summary>
     Private Function LineName_Local(ByVal ledgerName As String, ByVal groupType As LedgerGroupType) As Boolean
-        Dim dt As DataTable = New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT l.LedgerName FROM Ledger l INNER JOIN Groups g ON g.ID = l.GroupID WHERE l.LedgerName = @p0 AND g.GroupType = @p1", ledgerName, CInt(groupType))
+        Dim dt As DataTable = New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT Name FROM LEDGER WHERE Name = @p0 AND GroupsID = @p1", ledgerName, CInt(groupType))
         Return dt IsNot Nothing AndAlso dt.Rows.Count > 0
     End Function
 
@@ -76,14 +78,14 @@ Partial Public Class frmPOS
 
     ''' <summary>Guess: the ledger type (normal 0, bill-wise 1) of the tax kind's ledgers, as set for the company.</summary>
     Private Function LedgerType(ByVal taxKind As String) As Integer
-        Dim dt As DataTable = New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT LedgerType FROM Ledger WHERE LedgerName = @p0", taxKind)
+        Dim dt As DataTable = New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT LedgerType FROM LEDGER WHERE Name = @p0", taxKind)
         If dt Is Nothing OrElse dt.Rows.Count = 0 OrElse IsDBNull(dt.Rows(0)(0)) Then Return 0
         Return CInt(dt.Rows(0)(0))
     End Function
 
     ''' <summary>Creates a ledger of the name and type (normal or bill-wise) under Duties and Taxes.</summary>
     Private Sub CreateLedger_Local(ByVal ledgerName As String, ByVal ledType As Integer)
-        Call New Global.BELMEVEL.DBMisc().ExecSQLQuery("INSERT INTO Ledger (LedgerName, LedgerType, GroupID) SELECT @p0, @p1, ID FROM Groups WHERE GroupType = @p2", ledgerName, ledType, CInt(LedgerGroupType.Duties_Taxes))
+        Call New Global.BELMEVEL.DBMisc().ExecSQLQuery("INSERT INTO LEDGER (Name, LedgerType, GroupsID) VALUES (@p0, @p1, @p2)", ledgerName, ledType, CInt(LedgerGroupType.Duties_Taxes))
     End Sub
 
     ''' <summary>
@@ -543,6 +545,7 @@ Partial Public Class frmPOS
 
         ' Laod voucher based on voucher id
         voucher_id = mVoucherID
+        LoadVoucher(mVoucherID)
 
     End Sub
 
@@ -560,7 +563,9 @@ Partial Public Class frmPOS
     End Function
 
     Private Function GetInventoryObject(ByVal iRow As Integer) As InventoryAllocation
-
+        Dim IA As InventoryAllocation = Nothing
+        mItems.TryGetValue(iRow, IA)
+        Return IA
     End Function
 
     Private Function GetPartyLedgerObject() As AccountingAllocation
@@ -571,8 +576,10 @@ Partial Public Class frmPOS
 
     End Sub
 
+    ''' <summary>A new, empty POS invoice of the screen's voucher type, dated as the screen.</summary>
     Private Sub GetPOSObject()
-
+        voucher = New DRADEREL.POSInvoice With {.VoucherTypeID = VoucherTypeID, .VoucherDate = voucher_date}
+        mItems.Clear()
     End Sub
 
     ''' <summary>
@@ -620,8 +627,9 @@ Partial Public Class frmPOS
     End Function
 
 
+    ''' <summary>What the tenders took (the debit lines of the invoice, before change was given).</summary>
     Private Function GetTotalAmountReceived() As Decimal
-
+        Return voucher.AccountingAllocations.OfType(Of AccountingAllocation)().Where(Function(a) a.IsDeemedPositive).Sum(Function(a) If(a.CashTendered <> 0, a.CashTendered, a.Amount))
     End Function
 
     Private Sub GetVoucherClassDefinedValues(ByVal rowindex As Integer, ByVal AA As AccountingAllocation, ByVal VoucherClassLedgerListID As Integer, ByVal VoucherClassID As Integer)
@@ -629,17 +637,33 @@ Partial Public Class frmPOS
     End Sub
 
     Public Function GetWindowID() As String Implements BELMEVEL.IWindowID.GetWindowID
-
+        Return "frmPOS"
     End Function
 
+    ''' <summary>The item grid: item, actual and billed quantity, rate, per, discount (%) and amount, one free row.</summary>
     Private Sub GridLoad()
-
+        grd.RowCount = 0
+        grd.ColCount = eCol.Amount
+        grd.RowCount = 1
+        grd.SetColVisible(1, False)
+        grd.SetColVisible(2, False)
+        For Each c As String() In New String()() {New String() {"ItemName", "Item"}, New String() {"ActualQty", "Actual Qty"}, New String() {"BilledQty", "Billed Qty"}, New String() {"Rate", "Rate"}, New String() {"Per", "Per"}, New String() {"Discount", "Disc %"}, New String() {"Amount", "Amount"}}
+            grd.SetHeaderName(CInt([Enum].Parse(GetType(eCol), c(0))), c(1))
+        Next
+        grd.SetColumnWidth(eCol.ItemName, 200)
+        grd.Item(1, eCol.Amount).ReadOnly = True
+        mItems.Clear()
     End Sub
 
+    ''' <summary>The tax ledger grid: ledger and amount (no tax ledgers are kept, so it stays empty).</summary>
     Private Sub GridLoad1()
 
         ' Column Style Defination
         colWidthIndexer = New System.Collections.ArrayList
+        grd1.RowCount = 0
+        grd1.ColCount = eColPayment.Narration
+        grd1.SetHeaderName(eColPayment.Heading, "Tax Ledger")
+        grd1.SetHeaderName(eColPayment.Narration, "Amount")
 
     End Sub
 
@@ -647,8 +671,40 @@ Partial Public Class frmPOS
 
     End Function
 
+    ''' <summary>
+    ''' Shows the saved invoice with this ID: its number and date, its items (the inventory lines of
+    ''' its sales line) and what its tenders took; 0 starts a new, numbered invoice.
+    ''' </summary>
     Protected Overrides Sub LoadVoucher(ByVal iVouchersID As Integer)
-
+        MyBase.LoadVoucher(iVouchersID)
+        GridLoad()
+        If iVouchersID = 0 Then
+            GetPOSObject()
+            DisplayNewVoucherNumber()
+        Else
+            voucher = CType(DRADEREL.Voucher.GetVoucher(iVouchersID), DRADEREL.POSInvoice)
+            VoucherTypeId = voucher.VoucherTypeID
+            txtInvoiceNo.Text = If(voucher.VoucherNumber, String.Empty)
+            dtp_VoucherDate.Value = voucher.VoucherDate
+            For Each AA As AccountingAllocation In voucher.AccountingAllocations
+                For Each IA As InventoryAllocation In AA.List_InventoryAllocations
+                    Dim row As Integer = grd.RowCount
+                    Dim item As DataRow() = dtItemName.Select("StockItemID = " & IA.StockItemID)
+                    IA.StockItemName = If(item.Length = 0, String.Empty, CStr(item(0)("StockItemName")))
+                    IA.ActualQuantity = IA.Quantity
+                    IA.BilledQuantity = IA.Quantity
+                    mItems(row) = IA
+                    grd.SetText(row, eCol.ItemName, IA.StockItemName)
+                    grd.SetText(row, eCol.ActualQty, IA.Quantity.ToString("0.##"))
+                    grd.SetText(row, eCol.BilledQty, IA.Quantity.ToString("0.##"))
+                    grd.SetText(row, eCol.Rate, IA.Rate.ToString("0.00"))
+                    grd.SetText(row, eCol.Amount, IA.Amount.ToString("0.00"))
+                    grd.RowCount += 1
+                Next
+            Next
+        End If
+        FillTotalAmountInlblTender()
+        ShowTotal()
     End Sub
 
     Private Sub RemoveUnnecessaryTaxLedgerTags(ByVal AAL As AccountingAllocations)
@@ -662,8 +718,54 @@ Partial Public Class frmPOS
     ''' <summary>
     ''' MyClass calls this class's BeforeSaveVoucher even if a derived class overrides it.
     ''' </summary>
+    ''' <summary>
+    ''' Saves the bill through 007's POSInvoice: one credit line on the sales ledger (the first
+    ''' under Sales Accounts) for the items' total, carrying the item lines (godown and batch), and
+    ''' the tenders' debit lines (Tender); change given back comes off the first tender. A bill
+    ''' whose tenders do not cover it is refused and stays on screen.
+    ''' </summary>
     Protected Overrides Sub Save()
         MyClass.BeforeSaveVoucher(VoucherId)
+        If Not grd.SaveGrid() Then Exit Sub
+        Dim salesLedger As DataRow() = dtLedgerName.Select("GroupsID = " & CInt(LedgerGroupType.Sales_Accounts))
+        If salesLedger.Length = 0 OrElse mItems.Count = 0 Then
+            ShowErrorMsgBox(If(mItems.Count = 0, BELMEVEL.ErrorCases.NoInventoryAllocation.ToString(), "No ledger under Sales Accounts."))
+            Exit Sub
+        End If
+        With voucher
+            .VoucherTypeID = VoucherTypeID
+            .VoucherDate = VoucherDate
+            .VoucherNumber = txtInvoiceNo.Text
+            .PartyName = cbo_Ledger.Text
+            For Each AA As AccountingAllocation In .AccountingAllocations.OfType(Of AccountingAllocation)().Where(Function(a) Not a.IsDeemedPositive).ToList()
+                .AccountingAllocations.Remove(AA)
+            Next
+            Dim sales As New AccountingAllocation With {.LedgerID = CInt(salesLedger(0)("ID")), .LedgerName = CStr(salesLedger(0)("Name")), .IsDeemedPositive = False}
+            For Each IA As InventoryAllocation In mItems.Values
+                If cbo_Godown.SelectedIndex >= 0 Then IA.BatchAllocations.Clear()
+                FillDefaultBatchAllocationsList(IA)
+                If cbo_Godown.SelectedIndex >= 0 Then IA.BatchAllocations(0).GodownName = cbo_Godown.Text
+                sales.List_InventoryAllocations.Add(IA)
+                sales.Amount += IA.Amount
+            Next
+            Dim change As Decimal = GetTotalAmountReceived() - sales.Amount
+            Dim tender As AccountingAllocation = .AccountingAllocations.OfType(Of AccountingAllocation)().FirstOrDefault(Function(a) a.IsDeemedPositive)
+            If tender IsNot Nothing AndAlso change > 0 Then
+                tender.CashTendered = If(tender.CashTendered <> 0, tender.CashTendered, tender.Amount)
+                tender.Balance = change
+                tender.Amount = tender.CashTendered - change
+            End If
+            .AccountingAllocations.Insert(0, sales)
+        End With
+        Try
+            voucher.Save()
+        Catch ex As ApplicationException
+            voucher.AccountingAllocations.RemoveAt(0)
+            ShowErrorMsgBox(ex.Message)
+            Exit Sub
+        End Try
+        OnMasterSave(New BELMEVEL.MasterSaveEventArgs With {.VouchersID = voucher.ID, .Success = True})
+        LoadVoucher(0)
     End Sub
 
     Private Sub PrintAfterSave(ByVal sGUID As String)
@@ -687,8 +789,13 @@ Partial Public Class frmPOS
 
     End Sub
 
+    ''' <summary>Sub-total of the items, tax (none kept), total, what was tendered and the balance still due.</summary>
     Private Sub ShowTotal()
-
+        Dim subTotal As Decimal = mItems.Values.Sum(Function(IA) IA.Amount)
+        lblSubTotal.Text = ShowMoney(subTotal)
+        lblTax.Text = ShowMoney(0)
+        lblTotal.Text = ShowMoney(subTotal)
+        lblBalance.Text = ShowMoney(subTotal - GetTotalAmountReceived())
     End Sub
 
     Private Function ShowTotalOnGrid() As Decimal
@@ -745,9 +852,52 @@ Partial Public Class frmPOS
 
     End Sub
     ' Validate Gidl when cell is leaved
+    ''' <summary>
+    ''' Takes a cell of an item row: an item of that name (a new line, with a free row below),
+    ''' its quantities, rate and discount; the amount is quantity x rate less the discount. False
+    ''' (and a note) for an unknown item or a value that is no number.
+    ''' </summary>
     Private Function ValidateGrid(ByRef dRow As Integer, ByRef dCol As Integer, ByVal sValue As String, ByVal iID As Integer) As Boolean
-
-
+        sValue = sValue.Trim
+        Dim IA As InventoryAllocation = GetInventoryObject(dRow)
+        If dCol = eCol.ItemName Then
+            If sValue = String.Empty Then
+                mItems.Remove(dRow)
+                ShowTotal()
+                Return True
+            End If
+            Dim found As DataRow() = dtItemName.Select("StockItemName = '" & sValue.Replace("'", "''") & "'")
+            If found.Length = 0 Then
+                grd.Notify(Text, "No stock item of that name.", dRow, dCol)
+                Return False
+            End If
+            If IA Is Nothing Then
+                IA = New InventoryAllocation With {.IsDeemedPositive = False}
+                mItems(dRow) = IA
+                If dRow = grd.RowCount Then grd.RowCount += 1
+            End If
+            IA.StockItemID = CInt(found(0)("StockItemID"))
+            IA.StockItemName = CStr(found(0)("StockItemName"))
+            IA.StockItem = New StockItemInfo With {.ID = IA.StockItemID, .Name = IA.StockItemName}
+            Return True
+        End If
+        If IA Is Nothing Then Return sValue = String.Empty
+        If dCol = eCol.Per Then Return True
+        If sValue <> String.Empty AndAlso Not IsNumeric(sValue) Then
+            grd.Notify(Text, "Enter a number.", dRow, dCol)
+            Return False
+        End If
+        grd.SetText(dRow, dCol, sValue)
+        If dCol = eCol.ActualQty AndAlso grd.GetText(dRow, eCol.BilledQty) = String.Empty Then grd.SetText(dRow, eCol.BilledQty, sValue)
+        IA.ActualQuantity = grd.GetDecimal(dRow, eCol.ActualQty)
+        IA.BilledQuantity = grd.GetDecimal(dRow, eCol.BilledQty)
+        IA.Quantity = IA.BilledQuantity
+        IA.Rate = grd.GetDecimal(dRow, eCol.Rate)
+        IA.Discount = grd.GetDecimal(dRow, eCol.Discount)
+        IA.Amount = Decimal.Round(IA.BilledQuantity * IA.Rate * (1 - IA.Discount / 100), DRADEREL.Globals.CurrencyRoundOffNumber)
+        grd.SetText(dRow, eCol.Amount, IA.Amount.ToString("0.00"))
+        ShowTotal()
+        Return True
     End Function
     Private Function ValidateGrid1(ByRef dRow As Integer, ByRef dCol As Integer, ByVal sValue As String, ByVal iID As Integer) As Boolean
 
@@ -825,6 +975,28 @@ Partial Public Class frmPOS
         'initialization
         bIsDiscount = True
         cbo_Ledger.Enabled = False
+
+        ' The item grid fills the screen above the tax ledger grid.
+        grd.Dock = DockStyle.Fill
+        grd1.Dock = DockStyle.Bottom
+        grd1.Height = 80
+        pnl_grdContainer.Controls.Add(grd1)
+        pnl_grdContainer.Controls.Add(grd)
+        TableLayoutPanel1.Dock = DockStyle.Top
+        TableLayoutPanel1.Height = 200
+        grd.BringToFront()
+        ' A new POS window lists the items and ledgers as they are now (the cache outlives the window).
+        For Each key As CacheKeys In New CacheKeys() {CacheKeys.GetStockItemClosing, CacheKeys.FillLedger}
+            BELMEVEL.Cache.CacheManager.Instance.RemoveByKey(key.ToString)
+        Next
+        BeforeLoad(Today)
+        cbo_Godown.DisplayMember = "Name"
+        cbo_Godown.ValueMember = "ID"
+        cbo_Godown.DataSource = New DBMisc().GetDataTableSQL("SELECT ID, Name FROM tblGodown ORDER BY Name")
+        lblVchName.Text = Text
+        GridLoad1()
+        LoadVoucher(0)
+        isLoading = False
 
     End Sub
 
@@ -927,8 +1099,8 @@ Partial Public Class frmPOS
     End Sub
 
 
-    Private Sub grd_ValidateCell(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean)
-
+    Private Sub grd_ValidateCell(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean) Handles grd.ValidateCell
+        Cancel = Not ValidateGrid(rowIndex, colIndex, value, ID)
     End Sub
 
     Private Sub grd1_CurrentCellAltKeyDown(ByVal sender As Object, ByVal keyCode As System.Windows.Forms.Keys)
@@ -942,8 +1114,24 @@ Partial Public Class frmPOS
 
     End Sub
 
+    ''' <summary>
+    ''' The payment options dialog for the bill's total; what it takes replaces the bill's tender
+    ''' lines. True when the user accepted it.
+    ''' </summary>
     Private Function DisplayPaymentOptionsForm() As Object
-
+        Using dlg As New frmPOSPaymentOptions()
+            dlg.Parameters = New ParamPOSPayment With {.TotalAmount = mItems.Values.Sum(Function(IA) IA.Amount), .Invoice = voucher}
+            dlg.Parameters.oDRADERELDataContract.Date = VoucherDate
+            dlg.SetData()
+            If dlg.ShowDialog(Me) <> DialogResult.OK Then Return False
+            For Each AA As AccountingAllocation In voucher.AccountingAllocations.OfType(Of AccountingAllocation)().Where(Function(a) a.IsDeemedPositive).ToList()
+                voucher.AccountingAllocations.Remove(AA)
+            Next
+            For Each AA As AccountingAllocation In dlg.Parameters.oDRADERELDataContract.AccountingAllocation
+                voucher.AccountingAllocations.Add(AA)
+            Next
+        End Using
+        Return True
     End Function
     Private Sub FillTotalAmountInlblTender()
         ' Math.Abs makes the tendered figure display as non-negative.
@@ -1003,7 +1191,9 @@ Partial Public Class frmPOS
     End Sub
 
     Private Sub ButtonTender_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonTender.Click
-
+        grd.SaveGrid()
+        If CBool(DisplayPaymentOptionsForm()) Then FillPaymentDetails()
+        FillTotalAmountInlblTender()
     End Sub
 
 

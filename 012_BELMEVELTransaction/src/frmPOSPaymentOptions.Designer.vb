@@ -28,7 +28,11 @@ Partial Public Class frmPOSPaymentOptions
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.SuspendLayout()
-
+        Me.grd = New GridExtensions.DataEntryGrid With {.Name = "grd", .Dock = System.Windows.Forms.DockStyle.Fill}
+        Me.Controls.Add(Me.grd)
+        Me.grd.BringToFront()
+        Me.Text = "Payment Options"
+        Me.ClientSize = New System.Drawing.Size(520, 220)
         '
         'frmPOSPaymentOptions
         '

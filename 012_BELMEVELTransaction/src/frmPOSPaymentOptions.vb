@@ -66,8 +66,14 @@ Partial Public Class frmPOSPaymentOptions
     End Sub
 
 
-    Private Sub grd_ValidateCell(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean)
-
+    ''' <summary>Only the amount received of a tender row is typed (a number); the totals follow.</summary>
+    Private Sub grd_ValidateCell(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean) Handles grd.ValidateCell
+        If colIndex <> COL_AMOUNT OrElse (value.Trim <> String.Empty AndAlso Not IsNumeric(value)) Then
+            Cancel = True
+            Exit Sub
+        End If
+        grd.SetText(rowIndex, colIndex, value.Trim)
+        ShowTotal()
     End Sub
 
     Private Sub grd_ValidateCellOnLostFocus(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer)
@@ -85,6 +91,19 @@ Partial Public Class frmPOSPaymentOptions
 #Region "Grid Methods"
 
 #Region " Get Tender Type DataTable "
+    ''' <summary>The tender (tblTender ID) of each grid row, from row 1.</summary>
+    Private ReadOnly mTenders As New List(Of Integer)
+
+    ''' <summary>One row per tender kind (GetTenderTypeDataTable): its name, the amount due and the amount received.</summary>
+    Private Sub FillTenderRows()
+        mTenders.Clear()
+        Dim dt As DataTable = GetTenderTypeDataTable()
+        grd.RowCount = dt.Rows.Count
+        For i As Integer = 0 To dt.Rows.Count - 1
+            mTenders.Add(CInt(dt.Rows(i)(0)))
+            grd.SetText(i + 1, COL_BANKCASH, CStr(dt.Rows(i)(1)))
+        Next
+    End Sub
 #End Region
 
 #Region " Get Bank Name DataTable "
@@ -153,8 +172,14 @@ Partial Public Class frmPOSPaymentOptions
 
 #Region "Show Total"
 
+    ''' <summary>Shows what is still due beside each tender and the amount received of the bill in the status bar.</summary>
     Private Sub ShowTotal()
-
+        If grd.RowCount = 0 Then FillTenderRows()
+        Dim received As Decimal = GetTotalAmountReceived()
+        For r As Integer = 1 To grd.RowCount
+            grd.SetText(r, 2, (Parameters.TotalAmount - received + grd.GetDecimal(r, COL_AMOUNT)).ToString("0.00"))
+        Next
+        StatusBarPanel1.Text = "Received " & received.ToString("0.00") & " of " & Parameters.TotalAmount.ToString("0.00")
     End Sub
 
 
@@ -189,9 +214,23 @@ Partial Public Class frmPOSPaymentOptions
 
 #End Region
 
+    ''' <summary>
+    ''' Puts one debit line per tender row with an amount received (the tender's ledger) into
+    ''' the invoice's payment data; False (the dialog stays open) when nothing was received.
+    ''' </summary>
     Private Function ValidateXMLBeforeClosing() As Boolean
-
-
+        If Not HasPaymentMade() Then
+            StatusBarPanel1.Text = "Enter the amount received against a tender."
+            Return False
+        End If
+        Dim list As List(Of AccountingAllocation) = Parameters.oDRADERELDataContract.AccountingAllocation
+        list.Clear()
+        For r As Integer = 1 To grd.RowCount
+            If grd.GetDecimal(r, COL_AMOUNT) <= 0 Then Continue For
+            Dim ledger As DataRow = New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT t.LedgerID, l.Name FROM tblTender t LEFT JOIN LEDGER l ON l.ID = t.LedgerID WHERE t.ID = @p0", mTenders(r - 1)).Rows(0)
+            list.Add(New AccountingAllocation With {.TenderID = mTenders(r - 1), .LedgerID = CInt(If(IsDBNull(ledger(0)), 0, ledger(0))), .LedgerName = Convert.ToString(ledger(1)), .Amount = grd.GetDecimal(r, COL_AMOUNT), .IsDeemedPositive = True})
+        Next
+        Return True
     End Function
 
 
@@ -217,7 +256,12 @@ Partial Public Class frmPOSPaymentOptions
     ''' allocation instead.
     ''' </summary>
     Private Function GetTotalAmountReceived(Optional ByVal AccAlloc As AccountingAllocation = Nothing) As Decimal
-
+        If AccAlloc IsNot Nothing Then Return AccAlloc.Amount
+        Dim total As Decimal = 0
+        For r As Integer = 1 To grd.RowCount
+            total += grd.GetDecimal(r, COL_AMOUNT)
+        Next
+        Return total
     End Function
 
 #End Region
@@ -241,7 +285,7 @@ Partial Public Class frmPOSPaymentOptions
     ''' No As clause is given, so the return type is Object.
     ''' </summary>
     Private Function HasPaymentMade()
-
+        Return GetTotalAmountReceived() > 0
     End Function
 
 #End Region

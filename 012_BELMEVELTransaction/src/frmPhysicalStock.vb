@@ -38,10 +38,12 @@ Public Class frmPhysicalStock
     Sub New(Optional ByVal iVouchersID As Integer = 0)
         MyBase.New()
         InitializeComponent()
+        currentVoucherID = iVouchersID
     End Sub
 
     Sub New(ByVal laVoucherTypeAbbr As String, ByVal laVoucherTypeID As Integer)
         Me.New(0)
+        VoucherTypeID = laVoucherTypeID
     End Sub
 
     Sub New(ByVal laVoucherTypeAbbr As String, ByVal laVoucherTypeID As Integer, ByVal voucherDate As Date)
@@ -604,7 +606,23 @@ Public Class frmPhysicalStock
         Return "frmPhysicalStock"
     End Function
 
+    ''' <summary>The grid's columns (item, godown, batch, dates, quantity, amount) and one free row.</summary>
     Private Sub GridSettings()
+        grd.RowCount = 0
+        grd.ColCount = eCol.Amount
+        grd.RowCount = 1
+        grd.SetColVisible(eCol.Hidden, False)
+        grd.SetColVisible(eCol.Extra, False)
+        grd.SetHeaderName(eCol.ProductName, "Name of Item")
+        grd.SetHeaderName(eCol.Godown, "Godown")
+        grd.SetHeaderName(eCol.Batch, "Batch")
+        grd.SetHeaderName(eCol.MfgDate, "Mfg Date")
+        grd.SetHeaderName(eCol.ExpiryDate, "Expiry")
+        grd.SetHeaderName(eCol.Quantity, "Quantity")
+        grd.SetHeaderName(eCol.Amount, "Amount")
+        grd.SetColumnWidth(eCol.ProductName, 180)
+        grd.Item(1, eCol.MfgDate).ReadOnly = True
+        grd.Item(1, eCol.ExpiryDate).ReadOnly = True
     End Sub
 
     Private Function HasNegativeQuantity() As Boolean
@@ -613,37 +631,44 @@ Public Class frmPhysicalStock
         Dim vAmount As String = GetSettings(DBSetting.Amount)
         Return False
     End Function
+    ''' <summary>
+    ''' Shows the saved physical stock voucher with this ID (0: a new, numbered one): its number,
+    ''' dates and narration, and one grid row per counted line (item, godown, batch, quantity,
+    ''' amount).
+    ''' </summary>
     Protected Overrides Sub LoadVoucher(ByVal iVouchersID As Integer)
-        Dim mo As VoucherMaster
-        Dim po As PhysicalStock
-        ' IsMemorizedEntry is set before the load can fail, so even a voucher that comes back
-        ' empty leaves Delete and Memorize returning at once. Nothing in this class sets it back
-        ' to False.
-        Me.IsMemorizedEntry = True
+        MyBase.LoadVoucher(iVouchersID)
         Me.hasDataManupulated = False
-        mo = objVoucher.Get_VoucherObject(iVouchersID)
-        ' CType throws InvalidCastException when the loaded object is not a PhysicalStock; only a
-        ' Nothing object reaches the check below.
-        po = CType(mo, PhysicalStock)
-        If po Is Nothing OrElse po.InventoryEntryList Is Nothing Then
-            Me.EmptyFill()
-            Return
+        currentVoucherID = iVouchersID
+        If iVouchersID = 0 Then
+            objVoucher.New_Temp_Voucher()
+            PhysicalStock = objVoucher.CreateObject()
+            PhysicalStock.VoucherTypeID = VoucherTypeID
+            PhysicalStock.VoucherDate = Today
+            PhysicalStock.VoucherNumber = If(objVoucher.New_VoucherNumber(), String.Empty)
+        Else
+            PhysicalStock = CType(DRADEREL.Voucher.GetVoucher(iVouchersID), PhysicalStock)
+            VoucherTypeID = PhysicalStock.VoucherTypeID
         End If
-        ' emptyMemorize enables the date fields first. If FillItemDetails then finds no usable
-        ' entries it calls EmptyFill, which disables them again.
+        Document = PhysicalStock
         emptyMemorize()
-
-        objMasterVoucher = mo
-        FillItemDetails()
-        grd.ClearSelection()
-
+        txtVoucherNo.Text = If(PhysicalStock.VoucherNumber, String.Empty)
+        DTP_VoucherDate.Value = PhysicalStock.VoucherDate
+        txt_Narration.Text = If(PhysicalStock.Narration, String.Empty)
+        GridSettings()
+        For Each IA As InventoryAllocation In PhysicalStock.InventoryEntryList
+            Dim row As Integer = grd.RowCount
+            grd.RowCount += 1
+            Dim BA As BatchAllocation = IA.BatchAllocationList.Item(0)
+            grd.SetText(row, eCol.ProductName, IA.StockItemName)
+            grd.SetText(row, eCol.Godown, BA.GodownName)
+            grd.SetText(row, eCol.Batch, BA.BatchName)
+            grd.SetText(row, eCol.Quantity, IA.ActualQuantity.ToString("0.##"))
+            grd.SetText(row, eCol.Amount, IA.Amount.ToString("0.00"))
+        Next
+        NoOfRowsInGridTotal(PhysicalStock.InventoryEntryList.Count)
         ' Reset again after the grid fill so that loading alone never counts as a user edit.
         IsVoucherModified = False
-
-
-        chkPostDated.Enabled = False
-
-
     End Sub
 
     Protected Overrides Sub Memorize()
@@ -694,7 +719,31 @@ Public Class frmPhysicalStock
         If keyData = (Keys.Alt Or Keys.Right) Then Return True
         Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
+    ''' <summary>
+    ''' Saves the counted lines through 007's PhysicalStock (rows without an item are dropped); a
+    ''' refused entry shows the reason and stays on screen, a saved one makes way for a new one.
+    ''' </summary>
     Protected Overrides Sub Save()
+        If Not grd.SaveGrid() Then Exit Sub
+        bWhileSaving = True
+        CompactInventoryAllocationObject()
+        With PhysicalStock
+            .VoucherTypeID = VoucherTypeID
+            .VoucherNumber = txtVoucherNo.Text
+            .VoucherDate = DTP_VoucherDate.Value
+            .Narration = txt_Narration.Text
+            .IsOptional = chkOptional.Checked
+            .IsPostDated = chkPostDated.Checked
+        End With
+        Try
+            PhysicalStock.Save()
+            OnMasterSave(New MasterSaveEventArgs With {.VouchersID = PhysicalStock.ID, .Success = True})
+            LoadVoucher(0)
+        Catch ex As ApplicationException
+            ShowErrorMsgBox(ex.Message)
+        Finally
+            bWhileSaving = False
+        End Try
     End Sub
 
     Private Sub SetMfgMinDate()
@@ -741,7 +790,68 @@ Public Class frmPhysicalStock
     Private Function ValidateGrid(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer) As Boolean
         'validate grid an block the grid until valid entry is done.
         'arrange in a order where the user is more prone for errors so that multiple if-else is less when the valid entry is checked.
-        Return False
+        value = value.Trim
+        Dim IA As InventoryAllocation = GetInventoryAllocationObject(rowIndex - 1)
+        Select Case colIndex
+            Case eCol.ProductName
+                If value = String.Empty Then
+                    If IA IsNot Nothing Then IA.IsDeleted = True
+                    Return True
+                End If
+                Dim found As DataTable = New DBMisc().GetDataTableSQL("SELECT ID, Name FROM tblStockItem WHERE Name = @p0", value)
+                If found.Rows.Count = 0 Then
+                    grd.Notify(Text, "No stock item of that name.", rowIndex, colIndex)
+                    Return False
+                End If
+                If IA Is Nothing Then
+                    IA = New InventoryAllocation With {.IsDeemedPositive = True, .IsPhysicalStock = True}
+                    IA.BatchAllocationList.Add(New BatchAllocation With {.BatchName = DRADEREL.CConst_DefaultPrimaryBatchname, .IsPhysicalStock = True, .InventoryAllocation = IA})
+                    PhysicalStock.InventoryEntryList.Add(IA)
+                    grd.RowCount += 1
+                End If
+                IA.IsDeleted = False
+                IA.StockItemID = CInt(found.Rows(0)("ID"))
+                IA.StockItemName = CStr(found.Rows(0)("Name"))
+                IA.ItemInfo = IA.StockItemName
+                IA.StockItem = New StockItemInfo With {.ID = IA.StockItemID, .Name = IA.StockItemName}
+                IA.BatchAllocationList(0).StockItemID = IA.StockItemID
+            Case eCol.Godown
+                If IA Is Nothing Then Return value = String.Empty
+                Dim found As DataTable = New DBMisc().GetDataTableSQL("SELECT ID, Name FROM tblGodown WHERE Name = @p0", value)
+                If found.Rows.Count = 0 AndAlso value <> String.Empty Then
+                    grd.Notify(Text, "No godown of that name.", rowIndex, colIndex)
+                    Return False
+                End If
+                With IA.BatchAllocationList(0)
+                    .GodownID = If(found.Rows.Count = 0, 0, CInt(found.Rows(0)("ID")))
+                    .GodownName = If(found.Rows.Count = 0, Nothing, CStr(found.Rows(0)("Name")))
+                    .Godown = New GodownInfo(.GodownID, .GodownName)
+                End With
+                IA.Godown = IA.BatchAllocationList(0).Godown
+            Case eCol.Batch
+                If IA Is Nothing Then Return value = String.Empty
+                IA.BatchAllocationList(0).BatchName = If(value = String.Empty, DRADEREL.CConst_DefaultPrimaryBatchname, value)
+            Case eCol.Quantity, eCol.Amount
+                If IA Is Nothing Then Return value = String.Empty
+                If value <> String.Empty AndAlso Not IsNumeric(value) Then
+                    grd.Notify(Text, "Enter a number.", rowIndex, colIndex)
+                    Return False
+                End If
+                grd.SetText(rowIndex, colIndex, value)
+                IA.ActualQuantity = grd.GetDecimal(rowIndex, eCol.Quantity)
+                IA.BilledQuantity = IA.ActualQuantity
+                IA.Quantity = IA.ActualQuantity
+                IA.Amount = grd.GetDecimal(rowIndex, eCol.Amount)
+                IA.Rate = If(IA.ActualQuantity = 0, 0, Math.Round(IA.Amount / IA.ActualQuantity, 2))
+                With IA.BatchAllocationList(0)
+                    .Quantity = IA.ActualQuantity
+                    .ActualQuantity = IA.ActualQuantity
+                    .Amount = IA.Amount
+                    .Rate = IA.Rate
+                End With
+        End Select
+        IsVoucherModified = True
+        Return True
     End Function
 
     Private Function ValidGodownAndBatch() As Boolean
@@ -762,6 +872,7 @@ Public Class frmPhysicalStock
 
     Private Sub CompactInventoryAllocationObject()
         ' Used to Delete those W/O with blank stockitem & FirstBatch/InventoryAllocation Object
+        PhysicalStock.InventoryEntryList.RemoveAll(Function(IA) IA.IsDeleted OrElse IA.StockItemID = 0)
     End Sub
 
 
@@ -779,8 +890,13 @@ Public Class frmPhysicalStock
 
 #Region "Form EventHandlerEvents"
 
+    ''' <summary>Puts the item grid under the header and shows the voucher (currentVoucherID, 0: new).</summary>
     Private Sub frmPhysicalStock_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-
+        grd = New GridExtensions.DataEntryGrid With {.Name = "grd", .Dock = DockStyle.Fill}
+        pnl_grdContainer.Controls.Add(grd)
+        grd.BringToFront()
+        lbl_VoucherTypeName.Text = Text
+        LoadVoucher(currentVoucherID)
     End Sub
 
     Private Sub frmStockJournal_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
@@ -806,8 +922,8 @@ Public Class frmPhysicalStock
     End Sub
 
 
-    Private Sub grdProductLicense_ValidateCell(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean)
-
+    Private Sub grdProductLicense_ValidateCell(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean) Handles grd.ValidateCell
+        Cancel = Not ValidateGrid(rowIndex, colIndex, value, ID)
     End Sub
 
     Private Sub grd_ValidateCellOnLostFocus(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer)

@@ -8,17 +8,17 @@ Namespace Global.BELMEVEL.BL.Inventory
         ''' transactions flag are taken as given.
         ''' </summary>
         Public Shared Function GetStockItemClosing(ByVal asOn As Date, Optional ByVal godownID As Integer = 0, Optional ByVal stockItemID As Integer = 0, Optional ByVal openingAllowed As Boolean = False) As DataTable
-            Return New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT i.StockItemID, i.StockItemName, ISNULL((SELECT SUM(ia.Quantity) FROM InventoryAllocation ia INNER JOIN Vouchers v ON v.VouchersID = ia.VouchersID WHERE ia.StockItemsID = i.StockItemID AND v.VoucherDate <= @p0), 0) AS Closing FROM StockItems i ORDER BY i.StockItemName", asOn)
+            Return New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT i.ID AS StockItemID, i.Name AS StockItemName, ISNULL(i.Openingbalance, 0) + ISNULL((SELECT SUM(CASE WHEN ia.IsDeemedPositive = 1 THEN ia.Quantity ELSE -ia.Quantity END) FROM InventoryAllocation ia INNER JOIN Vouchers v ON v.VouchersID = ia.VouchersID WHERE ia.StockItemsID = i.ID AND v.VoucherDate <= @p0), 0) AS Closing FROM tblStockItem i ORDER BY i.Name", asOn)
         End Function
 
         ''' <summary>The stock items (with their bar codes, STOCKITEMBARCODE) the screens sell as of the date.</summary>
         Public Shared Function GetStockItems(ByVal asOn As Date) As DataTable
-            Return New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT * FROM StockItems ORDER BY StockItemName")
+            Return New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT i.ID AS StockItemID, i.Name AS StockItemName, i.Partnumber AS STOCKITEMBARCODE FROM tblStockItem i ORDER BY i.Name")
         End Function
 
-        ''' <summary>The ledgers the POS ledger combo lists as of the date.</summary>
+        ''' <summary>The ledgers the POS ledger combo lists as of the date (ID, Name, GroupsID: the group they are under).</summary>
         Public Shared Function FillLedgerCombo(ByVal asOn As Date) As DataTable
-            Return New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT * FROM Ledger ORDER BY LedgerName")
+            Return New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT ID, Name, GroupsID FROM LEDGER ORDER BY Name")
         End Function
     End Class
 End Namespace

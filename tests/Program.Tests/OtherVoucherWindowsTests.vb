@@ -14,6 +14,8 @@ Public Class OtherVoucherWindowsTests
 
     ''' <summary>The texts of the modal dialogs that opened during the test (each closed at once).</summary>
     Private ReadOnly Dialogs As New List(Of String)
+    ''' <summary>What to do with the next modal dialog instead of closing it.</summary>
+    Private DialogAnswer As Action(Of Form)
 
     ''' <summary>Runs test with the company open in the main window; a modal dialog is noted in Dialogs and closed.</summary>
     Private Sub WithMain(ByVal test As Action(Of MDIMain))
@@ -26,7 +28,9 @@ Public Class OtherVoucherWindowsTests
                                Dim d As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
                                If d Is Nothing Then Return
                                Dialogs.Add(String.Join(" ", d.Controls.Cast(Of Control)().Select(Function(c) c.Text)) & " " & d.Text)
-                               d.Close()
+                               Dim answer As Action(Of Form) = DialogAnswer
+                               DialogAnswer = Nothing
+                               If answer IsNot Nothing Then answer(d) Else d.Close()
                            End Sub
         Try
             t.Start()
@@ -61,10 +65,10 @@ Public Class OtherVoucherWindowsTests
         Return grd.CurrentCell.ConfirmChanges()
     End Function
 
-    ''' <summary>The texts of the grid's item rows (from row 4) in columns cols, joined by "|", the empty rows left out.</summary>
-    Friend Shared Function Rows(ByVal f As Form, ByVal grid As String, ByVal ParamArray cols() As Integer) As String()
+    ''' <summary>The texts of the grid's rows from firstRow in columns cols, joined by "|", the empty rows left out.</summary>
+    Friend Shared Function Rows(ByVal f As Form, ByVal grid As String, ByVal firstRow As Integer, ByVal ParamArray cols() As Integer) As String()
         Dim grd As GridExtensions.DataEntryGrid = CType(f.Controls.Find(grid, True).Single(), GridExtensions.DataEntryGrid)
-        Return Enumerable.Range(4, grd.RowCount - 3).Select(Function(r) String.Join("|", cols.Select(Function(c) grd(r, c).Text))).Where(Function(t) t.Trim("|"c) <> String.Empty).ToArray()
+        Return Enumerable.Range(firstRow, grd.RowCount - firstRow + 1).Select(Function(r) String.Join("|", cols.Select(Function(c) grd(r, c).Text))).Where(Function(t) t.Trim("|"c) <> String.Empty).ToArray()
     End Function
 
     Private Shared Sub Click(ByVal f As Form, ByVal button As String)
@@ -94,9 +98,77 @@ Public Class OtherVoucherWindowsTests
                      Dim id As Integer = CInt(db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Reference = 'MOVE-1'").Rows(0)(0))
                      Using reopened As New BELMEVEL.Transaction.frmStockJournal(id)
                          reopened.Show()
-                         Assert.Equal(New String() {"Steel Rod|Main Store|10|500.00", "|||500.00"}, Rows(reopened, "grd1", 1, 2, 6, 7))
-                         Assert.Equal(New String() {"Steel Rod|Site Store|10|500.00", "|||500.00"}, Rows(reopened, "grd2", 1, 2, 6, 7))
+                         Assert.Equal(New String() {"Steel Rod|Main Store|10|500.00", "|||500.00"}, Rows(reopened, "grd1", 4, 1, 2, 6, 7))
+                         Assert.Equal(New String() {"Steel Rod|Site Store|10|500.00", "|||500.00"}, Rows(reopened, "grd2", 4, 1, 2, 6, 7))
                          Assert.Equal("MOVE-1", reopened.Controls.Find("txt_ReferenceNo", True).Single().Text)
+                     End Using
+                 End Sub)
+    End Sub
+
+    ''' <summary>The lines of the voucher with that reference or number: ledger, amount, Dr (True) / Cr.</summary>
+    Private Function AccountingLines(ByVal where As String) As String()
+        Return db.Query("HomeCo", "SELECT v.EntityType, l.Name, a.Amount, a.DeemedPositive FROM Vouchers v INNER JOIN AccountingAllocations a ON a.VouchersID = v.VouchersID INNER JOIN LEDGER l ON l.ID = a.LedgerID WHERE " & where & " ORDER BY a.AccountingAllocationsID").Rows.Cast(Of DataRow)().Select(Function(r) String.Format("{0} {1} {2:0.00} {3}", r(0), r(1), CDec(r(2)), CBool(r(3)))).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub APOSBillWithTwoItemsPaidByATenderIsSavedWithItsItemsAndTheChangeGivenBackAndReopens()
+        db.Execute("HomeCo", "INSERT INTO tblStockItem (Name) VALUES ('Pen')", "INSERT INTO tblStockItem (Name) VALUES ('Notebook')", "INSERT INTO LEDGER (Name, GroupsID) VALUES ('Counter Sales', 230)", "INSERT INTO LEDGER (Name, GroupsID) VALUES ('Till', 210)", "INSERT INTO tblTender (Name, LedgerID) SELECT 'Cash tender', ID FROM LEDGER WHERE Name = 'Till'")
+        WithMain(Sub(main)
+                     Dim f As Form = OpenFromGallery(main, "POS Invoice")
+                     f.Controls.Find("txtInvoiceNo", True).Single().Text = "POS-77"
+                     Enter(f, "POSCash", 1, 3, "Pen")
+                     Enter(f, "POSCash", 1, 4, "2")
+                     Enter(f, "POSCash", 1, 6, "10")
+                     Enter(f, "POSCash", 2, 3, "Notebook")
+                     Enter(f, "POSCash", 2, 4, "1")
+                     Enter(f, "POSCash", 2, 6, "50")
+                     Assert.Equal("70.00", CType(Field(f, "lblTotal"), Label).Text)
+                     Dim due As String = Nothing
+                     DialogAnswer = Sub(d)
+                                        Dim tenders As GridExtensions.DataEntryGrid = CType(d.Controls.Find("grd", True).Single(), GridExtensions.DataEntryGrid)
+                                        due = tenders(1, 1).Text & " " & tenders(1, 2).Text
+                                        Enter(d, "grd", 1, 3, "100")
+                                        CType(d.Controls.Find("btnAccept", True).Single(), Button).PerformClick()
+                                    End Sub
+                     CType(Field(f, "ButtonTender"), Button).PerformClick()
+                     Assert.Equal("Cash tender 70.00", due)
+                     Assert.Equal("-30.00", CType(Field(f, "lblBalance"), Label).Text)
+                     Click(f, "btnSave")
+
+                     Assert.Equal(New String() {"POSInvoice Counter Sales 70.00 False", "POSInvoice Till 70.00 True"}, AccountingLines("v.VoucherNumber = 'POS-77'"))
+                     Dim items As String() = db.Query("HomeCo", "SELECT s.Name, a.Quantity, a.Rate, a.Amount FROM Vouchers v INNER JOIN InventoryAllocation a ON a.VouchersID = v.VouchersID INNER JOIN tblStockItem s ON s.ID = a.StockItemsID WHERE v.VoucherNumber = 'POS-77' ORDER BY a.ID").Rows.Cast(Of DataRow)().Select(Function(r) String.Format("{0} {1:0} {2:0.00} {3:0.00}", r(0), CDec(r(1)), CDec(r(2)), CDec(r(3)))).ToArray()
+                     Assert.Equal(New String() {"Pen 2 10.00 20.00", "Notebook 1 50.00 50.00"}, items)
+
+                     Dim id As Integer = CInt(db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE VoucherNumber = 'POS-77'").Rows(0)(0))
+                     f.GetType().GetMethod("LoadVoucher", BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Type() {GetType(Integer)}, Nothing).Invoke(f, New Object() {id})
+                     Dim grd As GridExtensions.DataEntryGrid = CType(f.Controls.Find("POSCash", True).Single(), GridExtensions.DataEntryGrid)
+                     Assert.Equal(New String() {"Pen 2 10.00 20.00", "Notebook 1 50.00 50.00"}, Enumerable.Range(1, 2).Select(Function(r) String.Join(" ", grd(r, 3).Text, grd(r, 5).Text, grd(r, 6).Text, grd(r, 9).Text)).ToArray())
+                     Assert.Equal("70.00", CType(Field(f, "lblTendered"), Label).Text)
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub APhysicalStockEntryIsSavedWithItsCountedLinesAndReopens()
+        db.Execute("HomeCo", "INSERT INTO tblStockItem (Name) VALUES ('Cement Bag')", "INSERT INTO tblGodown (Name) VALUES ('Yard')")
+        WithMain(Sub(main)
+                     Dim f As Form = OpenFromGallery(main, "Physical Stock")
+                     f.Controls.Find("txt_Narration", True).Single().Text = "Year-end count"
+                     Assert.False(Enter(f, "grd", 1, 2, "Sand Bag"))
+                     Enter(f, "grd", 1, 2, "Cement Bag")
+                     Enter(f, "grd", 1, 3, "Yard")
+                     Enter(f, "grd", 1, 4, "B-12")
+                     Enter(f, "grd", 1, 7, "48")
+                     Enter(f, "grd", 1, 8, "14400")
+                     Click(f, "btnSave")
+
+                     Dim lines As String() = db.Query("HomeCo", "SELECT v.EntityType, v.VoucherTypesID, s.Name, b.GodownName, b.BatchName, a.Quantity, a.Amount, a.IsDeemedPositive FROM Vouchers v INNER JOIN InventoryAllocation a ON a.VouchersID = v.VouchersID INNER JOIN tblStockItem s ON s.ID = a.StockItemsID INNER JOIN BatchAllocations b ON b.VouchersID = v.VouchersID AND b.InventoryID = a.ID WHERE v.Narration = 'Year-end count'").Rows.Cast(Of DataRow)().Select(Function(r) String.Format("{0} {1} {2} {3} {4} {5:0} {6:0} {7}", r(0), r(1), r(2), r(3), r(4), CDec(r(5)), CDec(r(6)), CBool(r(7)))).ToArray()
+                     Assert.Equal(New String() {"PhysicalStock 13 Cement Bag Yard B-12 48 14400 True"}, lines)
+
+                     Dim id As Integer = CInt(db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Narration = 'Year-end count'").Rows(0)(0))
+                     Using reopened As New BELMEVEL.Transaction.frmPhysicalStock(id)
+                         reopened.Show()
+                         Assert.Equal(New String() {"Cement Bag|Yard|B-12|48|14400.00"}, Rows(reopened, "grd", 1, 2, 3, 4, 7, 8))
+                         Assert.Equal("Year-end count", reopened.Controls.Find("txt_Narration", True).Single().Text)
                      End Using
                  End Sub)
     End Sub

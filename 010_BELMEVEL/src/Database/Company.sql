@@ -1487,3 +1487,10 @@ GO
 -- (007 StockLines: InventoryAllocation under ledger 0) keep their side, 1 for a destination / inward line.
 ALTER TABLE InventoryAllocation ADD IsDeemedPositive bit NULL
 GO
+-- A ledger's type (012 frmPOS: 0 normal, 1 bill-wise tax ledgers it creates under Duties & Taxes).
+ALTER TABLE LEDGER ADD LedgerType int NULL
+GO
+-- The POS payment options' tender kinds (012 frmPOSPaymentOptions.GetTenderTypeDataTable reads SALESTYPE): the
+-- tenders of 013's tender master (tblTender) with the ledger each tender is paid into.
+CREATE VIEW SALESTYPE AS SELECT ID AS SALESTYPECODE, Name AS SALESTYPEDESC, LedgerID FROM tblTender
+GO
