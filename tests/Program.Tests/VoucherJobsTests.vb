@@ -1,0 +1,246 @@
+Imports System.Data
+Imports System.Reflection
+Imports BELMEVEL
+Imports BELMEVEL.UI
+
+''' <summary>The accounting voucher window's jobs (012 frmVoucher): numbering, lines, the voucher list, attachments.</summary>
+<Collection("Company")>
+Public Class VoucherJobsTests
+    Private ReadOnly db As CompanyDatabaseFixture
+
+    Public Sub New(ByVal fixture As CompanyDatabaseFixture)
+        db = fixture
+    End Sub
+
+    ''' <summary>Runs test in the main window of the open company.</summary>
+    Private Shared Sub WithMain(ByVal test As Action(Of MDIMain))
+        Dim companies As New BELMEVEL.CompanyCollection
+        companies.OpenCompany("HomeCo", True)
+        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            test(main)
+        Finally
+            main.Hide()
+            main.Dispose()
+            Singleton.BELMEVELInstance = Nothing
+            companies.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>Runs action while answer handles each modal window that opens; the message boxes' texts seen.</summary>
+    Private Shared Function Answering(ByVal answer As Action(Of Form), ByVal action As Action) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim handled As New HashSet(Of Form)
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
+                               If f Is Nothing OrElse Not handled.Add(f) Then Return
+                               Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                               If text IsNot Nothing Then seen.Add(CStr(text.GetValue(f)))
+                               answer(f)
+                           End Sub
+        t.Start()
+        action()
+        t.Dispose()
+        Return seen
+    End Function
+
+    ''' <summary>Clicks the button of a window with that caption.</summary>
+    Private Shared Sub Click(ByVal f As Form, ByVal caption As String)
+        f.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = caption).PerformClick()
+    End Sub
+
+    Private Shared Function Grid(ByVal voucher As Form) As GridExtensions.DataEntryGrid
+        Return CType(voucher.Controls.Find("grd", True).Single(), GridExtensions.DataEntryGrid)
+    End Function
+
+    <Fact>
+    Public Sub EachVoucherTypeIsSavedAsItsKindWithItsNumberAndItsParty()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Kind Cash', 210), ('Kind Bank', 220), ('Kind Tax', 140), ('Kind Expense', 280)",
+                   "INSERT INTO LEDGER (Name) VALUES ('Kind Party')")
+        Dim entries As String(,) = {{"Payment", "Kind Expense", "Kind Cash", "Payment"}, {"Receipt", "Kind Party", "Kind Bank", "Receipt"}, {"Contra", "Kind Bank", "Kind Cash", "Contra"},
+                                    {"Journal", "Kind Expense", "Kind Party", "Journal"}, {"Sales", "Kind Party", "Kind Tax", "SalesVoucher"}, {"Purchase", "Kind Party", "Kind Tax", "PurchaseVoucher"},
+                                    {"Credit Note", "Kind Party", "Kind Tax", "CreditNote"}, {"Debit Note", "Kind Party", "Kind Tax", "DebitNote"}, {"Memo", "Kind Expense", "Kind Party", "Memorandum"}}
+        Dim shown As New List(Of String)
+        WithMain(Sub(main)
+                     For i As Integer = 0 To entries.GetUpperBound(0)
+                         Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, entries(i, 0))
+                         voucher.Controls.Find("DTP_VoucherDate", True).Single().Text = Date.Today.ToString("dd/MM/yyyy")
+                         voucher.Controls.Find("txt_Narration", True).Single().Text = "Kind " & entries(i, 0)
+                         Dim firstDr As Boolean = Grid(voucher)(1, 2).Text = "Dr"
+                         VoucherEntryTests.Enter(voucher, 1, 3, entries(i, 1))
+                         VoucherEntryTests.Enter(voucher, 1, If(firstDr, 8, 9), "70")
+                         VoucherEntryTests.Enter(voucher, 2, 3, entries(i, 2))
+                         VoucherEntryTests.Enter(voucher, 2, If(firstDr, 9, 8), "70")
+                         shown.Add(voucher.Controls.Find("txtVoucherNo", True).Single().Text)
+                         Press(voucher, Keys.Control Or Keys.A)
+                         voucher.Close()
+                     Next
+                 End Sub)
+        For i As Integer = 0 To entries.GetUpperBound(0)
+            Dim row As DataRow = db.Query("HomeCo", "SELECT v.EntityType, v.VoucherNumber, v.PartyName, t.Name FROM Vouchers v INNER JOIN VoucherType t ON t.VoucherType_Id = v.VoucherTypesID WHERE v.Narration = 'Kind " & entries(i, 0) & "'").Rows(0)
+            Assert.NotEqual("", shown(i))
+            Assert.Equal(String.Join("|", entries(i, 3), shown(i), entries(i, 1), entries(i, 0)), String.Join("|", row(0), row(1), row(2), row(3)))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub APaymentsCreditLineTakesOnlyACashOrBankLedger()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Supplier P')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Petty Cash P', 210)")
+        WithMain(Sub(main)
+                     Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Payment")
+                     Dim g As GridExtensions.DataEntryGrid = Grid(voucher)
+                     g.CurrentCell.MoveTo(2, 3)
+                     g.CurrentCell.StartEdit()
+                     g.Controls.OfType(Of TextBox)().Single().Text = "Supplier P"
+                     Assert.False(g.CurrentCell.ConfirmChanges())
+                     g.Controls.OfType(Of TextBox)().Single().Text = "Petty Cash P"
+                     Assert.True(g.CurrentCell.ConfirmChanges())
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ANewVoucherIsNumberedByItsPlaceInItsTypeSinceTheRestartBetweenPrefixAndSuffix()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Vendor DN')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Returns DN', 140)",
+                   "INSERT INTO VoucherPrefix (VTypeID, Particulars) VALUES (8, 'DN/')", "INSERT INTO VoucherSuffix (VTypeID, Particulars) VALUES (8, '/26')",
+                   "INSERT INTO VoucherRestartNumbering (VTypeID, RestartFrom, Particulars, StartingNo) VALUES (8, '2026-12-01', 'Additional', 'auto')",
+                   "INSERT INTO Vouchers (EntityType, VoucherTypesID, VoucherNumber, VoucherDate, Narration) VALUES ('DebitNote', 8, 'DN/7/26', '2026-11-20', 'Numbered DN')")
+        WithMain(Sub(main)
+                     Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Debit Note")
+                     For Each day As String In New String() {"10/12/2026", "05/12/2026"}
+                         voucher.Controls.Find("DTP_VoucherDate", True).Single().Text = day
+                         voucher.Controls.Find("txt_Narration", True).Single().Text = "Numbered DN"
+                         VoucherEntryTests.Enter(voucher, 1, 3, "Vendor DN")
+                         VoucherEntryTests.Enter(voucher, 1, 8, "40")
+                         VoucherEntryTests.Enter(voucher, 2, 3, "Returns DN")
+                         VoucherEntryTests.Enter(voucher, 2, 9, "40")
+                         Press(voucher, Keys.Control Or Keys.A)
+                     Next
+                 End Sub)
+        Dim numbers As String() = db.Query("HomeCo", "SELECT VoucherDate, VoucherNumber, PartyName FROM Vouchers WHERE Narration = 'Numbered DN' ORDER BY VoucherDate").Rows.Cast(Of DataRow)().Select(Function(r) String.Format("{0:MM-dd} {1} {2}", CDate(r(0)), r(1), r(2))).ToArray()
+        Assert.Equal(New String() {"11-20 DN/7/26 ", "12-05 DN/1/26 Vendor DN", "12-10 DN/2/26 Vendor DN"}, numbers)
+    End Sub
+
+    <Fact>
+    Public Sub ASalesVoucherTakesTwoStockItemsOnItsSalesLineAndKeepsThem()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Item Buyer')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Item Sales', 230)",
+                   "INSERT INTO tblStockItem (Name) VALUES ('Widget S')", "INSERT INTO tblStockItem (Name) VALUES ('Gadget S')")
+        Dim type = Sub(g As GridExtensions.DataEntryGrid, row As Integer, col As Integer, text As String)
+                       g.CurrentCell.MoveTo(row, col)
+                       g.CurrentCell.StartEdit()
+                       g.Controls.OfType(Of TextBox)().Single().Text = text
+                       Assert.True(g.CurrentCell.ConfirmChanges(), text)
+                   End Sub
+        WithMain(Sub(main)
+                     Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Sales")
+                     voucher.Controls.Find("txt_Narration", True).Single().Text = "Two items sold"
+                     VoucherEntryTests.Enter(voucher, 1, 3, "Item Buyer")
+                     VoucherEntryTests.Enter(voucher, 1, 8, "130")
+                     Answering(Sub(f) f.BeginInvoke(New Action(Sub()
+                                                                   Dim g As GridExtensions.DataEntryGrid = CType(Field(f, "grd"), GridExtensions.DataEntryGrid)
+                                                                   type(g, 1, 1, "Widget S") : type(g, 1, 2, "2") : type(g, 1, 3, "50")
+                                                                   type(g, 2, 1, "Gadget S") : type(g, 2, 2, "1") : type(g, 2, 3, "30")
+                                                                   g.RaiseCurrentCellKeyDown(New KeyEventArgs(Keys.Control Or Keys.A))
+                                                               End Sub)), Sub() VoucherEntryTests.Enter(voucher, 2, 3, "Item Sales"))
+                     Assert.Equal("130", Grid(voucher)(2, 9).Text)
+                     Press(voucher, Keys.Control Or Keys.A)
+                 End Sub)
+        Dim items As String() = db.Query("HomeCo", "SELECT s.Name, i.Quantity, i.Rate, i.Amount, l.Name FROM InventoryAllocation i INNER JOIN Vouchers v ON v.VouchersID = i.VouchersID INNER JOIN tblStockItem s ON s.ID = i.StockItemsID INNER JOIN LEDGER l ON l.ID = i.LedgerID WHERE v.Narration = 'Two items sold' ORDER BY i.InventoryAllocationID").Rows.Cast(Of DataRow)().Select(Function(r) String.Format("{0} {1:0} {2:0} {3:0} {4}", r(0), CDec(r(1)), CDec(r(2)), CDec(r(3)), r(4))).ToArray()
+        Assert.Equal(New String() {"Widget S 2 50 100 Item Sales", "Gadget S 1 30 30 Item Sales"}, items)
+    End Sub
+
+    <Fact>
+    Public Sub AnAmountMovesWithItsLinesSideAndALineWithoutAmountIsRefusedWithItsMessage()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Rent J')", "INSERT INTO LEDGER (Name) VALUES ('Owner J')")
+        WithMain(Sub(main)
+                     Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Journal")
+                     voucher.Controls.Find("txt_Narration", True).Single().Text = "Zero line journal"
+                     VoucherEntryTests.Enter(voucher, 1, 3, "Rent J")
+                     VoucherEntryTests.Enter(voucher, 1, 8, "250")
+                     VoucherEntryTests.Enter(voucher, 1, 2, "Cr")
+                     Assert.Equal({"", "250"}, {Grid(voucher)(1, 8).Text, Grid(voucher)(1, 9).Text})
+                     VoucherEntryTests.Enter(voucher, 2, 2, "Dr")
+                     VoucherEntryTests.Enter(voucher, 2, 3, "Owner J")
+                     Dim seen As List(Of String) = Answering(Sub(box) box.Close(), Sub() Press(voucher, Keys.Control Or Keys.A))
+                     Assert.Equal("Every line of the entry needs an amount.", Assert.Single(seen))
+                 End Sub)
+        Assert.Equal(0, db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Narration = 'Zero line journal'").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub AVoucherDrilledIntoFromTheVoucherListIsAlteredAndDeleted()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Tenant L')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Cash L', 210)")
+        Const lines As String = "SELECT a.Amount FROM Vouchers v INNER JOIN AccountingAllocations a ON a.VouchersID = v.VouchersID WHERE v.Narration = 'Drilled receipt'"
+        WithMain(Sub(main)
+                     Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Receipt")
+                     voucher.Controls.Find("txt_Narration", True).Single().Text = "Drilled receipt"
+                     VoucherEntryTests.Enter(voucher, 1, 3, "Tenant L")
+                     VoucherEntryTests.Enter(voucher, 1, 9, "200")
+                     VoucherEntryTests.Enter(voucher, 2, 3, "Cash L")
+                     VoucherEntryTests.Enter(voucher, 2, 8, "200")
+                     Press(voucher, Keys.Control Or Keys.A)
+                     Dim id As Integer = CInt(db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Narration = 'Drilled receipt'").Rows(0)(0))
+
+                     Dim drill = Function() As Form
+                                     Dim list As ListView = main.MdiChildren.OfType(Of TransactionForm)().Single().Controls.OfType(Of ListView)().Single()
+                                     list.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "frmEditVouchers").Selected = True
+                                     GetType(ListView).GetMethod("OnItemActivate", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(list, New Object() {EventArgs.Empty})
+                                     Dim vouchers As Form = main.MdiChildren.Last(Function(f) f.GetType().Name = "frmEditVouchers")
+                                     Dim view As DevExpress.XtraGrid.Views.Grid.GridView = CType(Field(vouchers, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
+                                     Dim rows As DataTable = CType(CType(vouchers.Controls.Find("grd", True).Single(), DataGridView).DataSource, DataTable)
+                                     view.FocusedRowHandle = rows.Rows.IndexOf(rows.Select("VouchersID = " & id).Single())
+                                     GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(vouchers.Controls.Find("grd", True).Single(), New Object() {EventArgs.Empty})
+                                     vouchers.Close()
+                                     Return main.MdiChildren.Last(Function(f) f.GetType().Name = "frmVouchers" AndAlso Not f.IsDisposed)
+                                 End Function
+                     Dim opened As Form = drill()
+                     Assert.Equal("Tenant L", Grid(opened)(1, 3).Text)
+                     VoucherEntryTests.Enter(opened, 1, 9, "260")
+                     VoucherEntryTests.Enter(opened, 2, 8, "260")
+                     Press(opened, Keys.Control Or Keys.A)
+                     opened.Close()
+                     Assert.Equal({260D, 260D}, db.Query("HomeCo", lines).Rows.Cast(Of DataRow)().Select(Function(r) CDec(r(0))).ToArray())
+                     Assert.Equal(id, CInt(db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Narration = 'Drilled receipt'").Rows(0)(0)))
+
+                     opened = drill()
+                     Answering(Sub(box) Click(box, "Yes"), Sub() CType(Field(opened, "btnDelete"), Button).PerformClick())
+                 End Sub)
+        Assert.Equal(0, db.Query("HomeCo", lines).Rows.Count)
+        Assert.Equal(0, db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Narration = 'Drilled receipt'").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub AFileAttachedToAVoucherIsKeptUnderItAndShownWhenItIsReopened()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Landlord A')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Bank A', 220)")
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "lease-" & Guid.NewGuid().ToString("N") & ".txt")
+        IO.File.WriteAllText(file, "lease")
+        Dim shown As String = Nothing
+        WithMain(Sub(main)
+                     Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Payment")
+                     voucher.Controls.Find("txt_Narration", True).Single().Text = "Attached payment"
+                     VoucherEntryTests.Enter(voucher, 1, 3, "Landlord A")
+                     VoucherEntryTests.Enter(voucher, 1, 8, "900")
+                     VoucherEntryTests.Enter(voucher, 2, 3, "Bank A")
+                     VoucherEntryTests.Enter(voucher, 2, 9, "900")
+                     Press(voucher, Keys.Control Or Keys.A)
+                     CType(Field(voucher, "btnPrev"), Button).PerformClick()
+                     Answering(Sub(f)
+                                   If f.GetType().Name = "frmAttachments" Then
+                                       Dim g As GridExtensions.DataEntryGrid = CType(Field(f, "grd"), GridExtensions.DataEntryGrid)
+                                       g(1, 2).Text = file
+                                       g(1, 3).Text = "Lease"
+                                       f.BeginInvoke(New Action(AddressOf CType(Field(f, "btn_OK"), Button).PerformClick))
+                                   Else
+                                       Click(f, "Yes")
+                                   End If
+                               End Sub, Sub() CType(Field(voucher, "btnAttachments"), Button).PerformClick())
+                     Answering(Sub(f)
+                                   shown = CType(Field(f, "grd"), GridExtensions.DataEntryGrid)(1, 2).Text
+                                   f.Close()
+                               End Sub, Sub() CType(Field(voucher, "btnAttachments"), Button).PerformClick())
+                 End Sub)
+        Assert.Equal(file, shown)
+        Assert.Equal(IO.Path.GetFileName(file) & " Lease", db.Query("HomeCo", "SELECT a.FILENAME, a.DESCRIPTION FROM ATTACHMENTS a INNER JOIN Vouchers v ON v.Guid = a.GUID WHERE v.Narration = 'Attached payment'").Rows.Cast(Of DataRow)().Select(Function(r) r(0) & " " & r(1)).Single())
+    End Sub
+End Class
