@@ -92,15 +92,24 @@ Partial Public Class frmManufacturingJournal
     ''' to a Date.
     ''' </summary>
     Public Sub New(ByVal iVouchersID As Integer, ByVal bMemorizedDocument As Boolean, Optional ByVal MemorizeDate As Date = #12:00:00 AM#)
+        Me.New(iVouchersID)
+        IsMemorizedEntry = bMemorizedDocument
     End Sub
 
     Public Sub New(ByVal iVouchersID As Integer)
+        MyBase.New()
+        InitializeComponent()
+        VouchersID = iVouchersID
     End Sub
 
     Public Sub New(ByVal laVoucherTypeAbbr As String, ByVal laVoucherTypeID As Integer)
+        MyBase.New(laVoucherTypeAbbr, laVoucherTypeID)
+        InitializeComponent()
     End Sub
 
     Public Sub New(ByVal laVoucherTypeAbbr As String, ByVal laVoucherTypeID As Integer, ByVal voucherDate As Date)
+        Me.New(laVoucherTypeAbbr, laVoucherTypeID)
+        StartDateTime = voucherDate
     End Sub
 #End Region
 
@@ -141,7 +150,18 @@ Partial Public Class frmManufacturingJournal
 
 
     End Sub
+    ''' <summary>The lists of the screen: items (product and components), godowns; the component grid laid out.</summary>
     Private Sub BeforeLoad(ByVal voucherDate As Date)
+        dtItemName = GetStockItemDataTable()
+        dtComponentItemName = GetComponentsStockItemDataTable()
+        dtGodownName = New DBMisc().GetDataTableSQL("SELECT ID, Name FROM tblGodown ORDER BY Name")
+        cboProductList.DisplayMember = "Name"
+        cboProductList.ValueMember = "ID"
+        cboProductList.DataSource = dtItemName
+        cboGodownList.DisplayMember = "Name"
+        cboGodownList.ValueMember = "ID"
+        cboGodownList.DataSource = dtGodownName
+        GridLoad1(False)
     End Sub
     Private Sub CalculateAndPopulateQuantiyAvailable()
     End Sub
@@ -226,9 +246,27 @@ Partial Public Class frmManufacturingJournal
     Private Function GetRateForMfgJrnl(ByVal IA As InventoryAllocation) As Decimal
 
     End Function
+    ''' <summary>The journal's lines on screen: its inward line as the product, the outward ones in grd1.</summary>
     Private Sub FillItemDetails(ByVal mjXML As ManufacturingJournal)
-
-
+        For Each IA As InventoryAllocation In mjXML.InventoryAllocations
+            If IA.IsDeemedPositive Then
+                mInventoryINobject = IA
+                cboProductList.SelectedValue = IA.StockItemID
+                txt_Qty.Text = IA.ActualQty.ToString("0.##")
+                If IA.BatchAllocations.Count > 0 Then
+                    cboGodownList.Text = IA.BatchAllocations(0).GodownName
+                    cboBatchList.Text = IA.BatchAllocations(0).BatchName
+                End If
+            Else
+                Dim row As Integer = grd1.RowCount
+                grd1.Item(row, eCol.ItemName).Tag = IA
+                grd1.SetText(row, eCol.ItemName, IA.StockItemName)
+                grd1.SetText(row, eCol.Quantity, IA.ActualQty.ToString("0.##"))
+                grd1.SetText(row, eCol.Rate, IA.Rate.ToString("0.00"))
+                grd1.SetText(row, eCol.Amount, IA.Amount.ToString("0.00"))
+                grd1.RowCount += 1
+            End If
+        Next
     End Sub
     Private Sub FillItemDetails_ForComboItem(ByVal mjXML As ManufacturingJournal)
 
@@ -276,7 +314,9 @@ Partial Public Class frmManufacturingJournal
     Private Sub GetGodownsDataTable(ByVal IA As InventoryAllocation, ByRef dtGodownName As DataTable)
 
     End Sub
+    ''' <summary>The component line of a row of grd1 (Nothing for a row without an item).</summary>
     Private Function GetInventoryOUTObject(ByVal iRow As Integer) As InventoryAllocation
+        Return TryCast(grd1.Item(iRow, eCol.ItemName).Tag, InventoryAllocation)
     End Function
     Private Function GetItemRow(ByVal dRow As Integer, ByVal grd As GridExtensions.DataEntryGrid) As Integer
 
@@ -287,7 +327,33 @@ Partial Public Class frmManufacturingJournal
     Private Function ValidateCostAndRate() As Boolean
 
     End Function
+    ''' <summary>
+    ''' Puts the screen into the journal: header, the product made (inward line: item, godown,
+    ''' batch, quantity, valued at the components' cost) and the components consumed (outward
+    ''' lines from the product's godown). False (and a message) without a product and quantity.
+    ''' </summary>
     Private Function GetMfgJournalObject() As Boolean
+        If cboProductList.SelectedIndex < 0 OrElse Not IsNumeric(txt_Qty.Text) OrElse CDec(txt_Qty.Text) <= 0 Then
+            ShowErrorMsgBox("Select the product and the quantity made.")
+            Return False
+        End If
+        FillInventoryINObject()
+        With MfgJournal
+            .VoucherTypeID = VoucherTypeID
+            .VoucherDate = DTP_VoucherDate.Value
+            .VoucherNumber = txtVoucherNo.Text
+            CType(MfgJournal, DRADEREL.Voucher).Reference = txt_ReferenceNo.Text
+            .InventoryAllocations.Clear()
+            .InventoryAllocations.Add(mInventoryINobject)
+            For r As Integer = 1 To grd1.RowCount
+                Dim IA As InventoryAllocation = GetInventoryOUTObject(r)
+                If IA Is Nothing Then Continue For
+                IA.List_BatchAllocations.Clear()
+                IA.List_BatchAllocations.Add(New BatchAllocation With {.BatchName = DRADEREL.CConst_DefaultPrimaryBatchname, .GodownName = cboGodownList.Text, .Quantity = IA.ActualQty, .ActualQuantity = IA.ActualQty, .Rate = IA.Rate, .Amount = IA.Amount})
+                .InventoryAllocations.Add(IA)
+            Next
+        End With
+        Return True
     End Function
     Private Function GetQuantity(ByVal iItemID As Integer, ByVal cQty As Decimal) As Decimal
     End Function
@@ -295,10 +361,10 @@ Partial Public Class frmManufacturingJournal
 
     End Function
     Private Function GetStockItemDataTable() As DataTable
-
+        Return New DBMisc().GetDataTableSQL("SELECT ID, Name FROM tblStockItem ORDER BY Name")
     End Function
     Private Function GetComponentsStockItemDataTable() As DataTable
-
+        Return GetStockItemDataTable()
     End Function
     Private Sub GetTaxLedgerDataTable()
 
@@ -315,8 +381,20 @@ Partial Public Class frmManufacturingJournal
     End Function
     Public Function GetWindowID() As String Implements BELMEVEL.IWindowID.GetWindowID
     End Function
+    ''' <summary>The components grid: item, quantity, rate and amount (columns 11 to 14), one free row.</summary>
     Private Sub GridLoad1(ByVal IsVoucherClass As Boolean)
-
+        If IsVoucherClass Then Return
+        grd1.RowCount = 0
+        grd1.ColCount = eCol.Amount
+        grd1.RowCount = 1
+        For c As Integer = 1 To eCol.ItemName - 1
+            grd1.SetColVisible(c, False)
+        Next
+        grd1.SetHeaderName(eCol.ItemName, "Components (consumed)")
+        grd1.SetHeaderName(eCol.Quantity, "Quantity")
+        grd1.SetHeaderName(eCol.Rate, "Rate")
+        grd1.SetHeaderName(eCol.Amount, "Amount")
+        grd1.SetColumnWidth(eCol.ItemName, 200)
     End Sub
     Private Sub GridLoad2()
 
@@ -331,19 +409,50 @@ Partial Public Class frmManufacturingJournal
     ''' bCheck is an optional ByRef. When a caller omits it, VB passes a temporary, and any value
     ''' set here is lost.
     ''' </summary>
+    ''' <summary>The components' total, shown as the cost of the quantity made.</summary>
     Private Sub GridTotal(Optional ByRef bCheck As Boolean = False)
-
+        Dim total As Decimal = 0
+        For r As Integer = 1 To grd1.RowCount
+            total += grd1.GetDecimal(r, eCol.Amount)
+        Next
+        lblNoOfQuantity.Text = "Cost " & total.ToString("0.00")
+        bCheck = total > 0
     End Sub
     Private Function IsBlankEntry() As Boolean
 
     End Function
     Private Function IsDataExists(ByVal StockItemID As Integer, ByVal ItemID As Integer) As Boolean
     End Function
+    ''' <summary>Shows the saved journal with this ID (0: a new one): its header, the product made and the components consumed.</summary>
     Protected Overloads Overrides Sub LoadVoucher(ByVal iVoucherId As Integer)
+        MyBase.LoadVoucher(iVoucherId)
+        MfgJournal = If(iVoucherId = 0, New ManufacturingJournal With {.VoucherTypeID = VoucherTypeID, .VoucherDate = StartDateTime, .VoucherNumber = GetNewVoucherNumber(StartDateTime, VoucherTypeID)}, CType(DRADEREL.Voucher.GetVoucher(iVoucherId), ManufacturingJournal))
+        Document = MfgJournal
+        VoucherTypeID = MfgJournal.VoucherTypeID
+        txtVoucherNo.Text = If(MfgJournal.VoucherNumber, String.Empty)
+        DTP_VoucherDate.Value = MfgJournal.VoucherDate
+        txt_ReferenceNo.Text = If(CType(MfgJournal, DRADEREL.Voucher).Reference, String.Empty)
+        txt_Qty.Text = String.Empty
+        cboBatchList.Text = String.Empty
+        GridLoad1(False)
+        FillItemDetails(MfgJournal)
+        GridTotal()
     End Sub
     Protected Overrides Sub Memorize()
     End Sub
+    ''' <summary>The product made as the journal's inward line: item, quantity, godown and batch, valued at the components' total.</summary>
     Private Sub FillInventoryINObject()
+        Dim total As Decimal = 0
+        For r As Integer = 1 To grd1.RowCount
+            total += grd1.GetDecimal(r, eCol.Amount)
+        Next
+        mInventoryINobject = New InventoryAllocation With {.IsDeemedPositive = True, .StockItemID = CInt(cboProductList.SelectedValue), .StockItemName = cboProductList.Text, .ActualQty = CDec(txt_Qty.Text), .Amount = total}
+        Dim IA As InventoryAllocation = mInventoryINobject
+        IA.StockItem = New StockItemInfo With {.ID = IA.StockItemID, .Name = IA.StockItemName}
+        IA.BilledQuantity = IA.ActualQty
+        IA.Quantity = IA.ActualQty
+        IA.Rate = Math.Round(total / IA.ActualQty, 2)
+        IA.List_BatchAllocations.Add(New BatchAllocation With {.BatchName = If(cboBatchList.Text = String.Empty, DRADEREL.CConst_DefaultPrimaryBatchname, cboBatchList.Text), .GodownName = cboGodownList.Text, .Quantity = IA.ActualQty, .ActualQuantity = IA.ActualQty, .Rate = IA.Rate, .Amount = total})
     End Sub
 
     ''' <summary>
@@ -363,9 +472,17 @@ Partial Public Class frmManufacturingJournal
 
 
     End Sub
+    ''' <summary>Saves the journal through 007's ManufacturingJournal; a refused one shows the reason and stays on screen.</summary>
     Protected Overrides Sub Save()
-
-
+        If Not grd1.SaveGrid() OrElse Not GetMfgJournalObject() Then Exit Sub
+        Try
+            MfgJournal.Save()
+        Catch ex As ApplicationException
+            ShowErrorMsgBox(ex.Message)
+            Exit Sub
+        End Try
+        OnMasterSave(New BELMEVEL.MasterSaveEventArgs With {.VouchersID = MfgJournal.ID, .Success = True})
+        LoadVoucher(0)
     End Sub
     Private Sub SetDefaultValues()
 
@@ -409,7 +526,54 @@ Partial Public Class frmManufacturingJournal
     ''' dRow and dCol are ByRef, as in OnValidateGrid2, so the caller's row and column may differ
     ''' after this call.
     ''' </summary>
+    ''' <summary>
+    ''' Takes a cell of a component row: an item of that name (a new outward line, with a free row
+    ''' below), its quantity and rate (or amount); the amount is quantity x rate. False (and a
+    ''' note) for an unknown item or a value that is no number.
+    ''' </summary>
     Private Function ValidateGrid(ByRef dRow As Integer, ByRef dCol As Integer, ByVal sValue As String, ByVal iID As Integer) As Boolean
+        sValue = sValue.Trim
+        Dim IA As InventoryAllocation = GetInventoryOUTObject(dRow)
+        If dCol = eCol.ItemName Then
+            If sValue = String.Empty Then
+                grd1.Item(dRow, eCol.ItemName).Tag = Nothing
+                Return True
+            End If
+            Dim found As DataRow() = dtComponentItemName.Select("Name = '" & sValue.Replace("'", "''") & "'")
+            If found.Length = 0 Then
+                grd1.Notify(Text, "No stock item of that name.", dRow, dCol)
+                Return False
+            End If
+            If IA Is Nothing Then
+                IA = New InventoryAllocation With {.IsDeemedPositive = False}
+                grd1.Item(dRow, eCol.ItemName).Tag = IA
+                If dRow = grd1.RowCount Then grd1.RowCount += 1
+            End If
+            IA.StockItemID = CInt(found(0)("ID"))
+            IA.StockItemName = CStr(found(0)("Name"))
+            IA.StockItem = New StockItemInfo With {.ID = IA.StockItemID, .Name = IA.StockItemName}
+            Return True
+        End If
+        If IA Is Nothing Then Return sValue = String.Empty
+        If sValue <> String.Empty AndAlso Not IsNumeric(sValue) Then
+            grd1.Notify(Text, "Enter a number.", dRow, dCol)
+            Return False
+        End If
+        grd1.SetText(dRow, dCol, sValue)
+        IA.ActualQty = grd1.GetDecimal(dRow, eCol.Quantity)
+        IA.BilledQuantity = IA.ActualQty
+        IA.Quantity = IA.ActualQty
+        If dCol = eCol.Amount Then
+            IA.Amount = grd1.GetDecimal(dRow, eCol.Amount)
+            IA.Rate = If(IA.ActualQty = 0, 0, Math.Round(IA.Amount / IA.ActualQty, 2))
+            grd1.SetText(dRow, eCol.Rate, IA.Rate.ToString("0.00"))
+        Else
+            IA.Rate = grd1.GetDecimal(dRow, eCol.Rate)
+            IA.Amount = IA.ActualQty * IA.Rate
+            grd1.SetText(dRow, eCol.Amount, IA.Amount.ToString("0.00"))
+        End If
+        GridTotal()
+        Return True
     End Function
     Private Sub ValidateGridBeforeSave()
     End Sub
@@ -418,8 +582,9 @@ Partial Public Class frmManufacturingJournal
 #Region "Form level Events"
     Private Sub frmStockJournal_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
-    Private Sub frmManufacturingJournal_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+    Private Sub frmManufacturingJournal_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        BeforeLoad(StartDateTime)
+        LoadVoucher(VouchersID)
     End Sub
     Private Sub frmManufacturingJournal_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
     End Sub
@@ -435,7 +600,8 @@ Partial Public Class frmManufacturingJournal
     ''' rowIndex, colIndex and Cancel are ByRef. Setting Cancel or changing the indexes here is
     ''' passed back to the grid that raised the event.
     ''' </summary>
-    Private Sub grd1_ValidateCell(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean)
+    Private Sub grd1_ValidateCell(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean) Handles grd1.ValidateCell
+        Cancel = Not ValidateGrid(rowIndex, colIndex, value, ID)
     End Sub
     Private Sub grd1_ValidateCellOnLostFocus(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer)
     End Sub

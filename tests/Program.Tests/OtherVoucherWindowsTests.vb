@@ -126,8 +126,9 @@ Public Class OtherVoucherWindowsTests
                      Dim due As String = Nothing
                      DialogAnswer = Sub(d)
                                         Dim tenders As GridExtensions.DataEntryGrid = CType(d.Controls.Find("grd", True).Single(), GridExtensions.DataEntryGrid)
-                                        due = tenders(1, 1).Text & " " & tenders(1, 2).Text
-                                        Enter(d, "grd", 1, 3, "100")
+                                        Dim row As Integer = Enumerable.Range(1, tenders.RowCount).Single(Function(r) tenders(r, 1).Text = "Cash tender")
+                                        due = tenders(row, 1).Text & " " & tenders(row, 2).Text
+                                        Enter(d, "grd", row, 3, "100")
                                         CType(d.Controls.Find("btnAccept", True).Single(), Button).PerformClick()
                                     End Sub
                      CType(Field(f, "ButtonTender"), Button).PerformClick()
@@ -169,6 +170,35 @@ Public Class OtherVoucherWindowsTests
                          reopened.Show()
                          Assert.Equal(New String() {"Cement Bag|Yard|B-12|48|14400.00"}, Rows(reopened, "grd", 1, 2, 3, 4, 7, 8))
                          Assert.Equal("Year-end count", reopened.Controls.Find("txt_Narration", True).Single().Text)
+                     End Using
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AManufacturingJournalConsumingTwoItemsIntoOneIsSavedAtTheirCostAndReopens()
+        db.Execute("HomeCo", "INSERT INTO tblStockItem (Name) VALUES ('Table Top')", "INSERT INTO tblStockItem (Name) VALUES ('Table Leg')", "INSERT INTO tblStockItem (Name) VALUES ('Dining Table')", "INSERT INTO tblGodown (Name) VALUES ('Workshop')")
+        WithMain(Sub(main)
+                     Dim f As Form = OpenFromGallery(main, "Manufacturing Journal")
+                     f.Controls.Find("txt_ReferenceNo", True).Single().Text = "MFG-5"
+                     CType(f.Controls.Find("cboProductList", True).Single(), ComboBox).Text = "Dining Table"
+                     CType(f.Controls.Find("cboGodownList", True).Single(), ComboBox).Text = "Workshop"
+                     f.Controls.Find("txt_Qty", True).Single().Text = "2"
+                     Enter(f, "grd1", 1, 11, "Table Top")
+                     Enter(f, "grd1", 1, 12, "2")
+                     Enter(f, "grd1", 1, 13, "1500")
+                     Enter(f, "grd1", 2, 11, "Table Leg")
+                     Enter(f, "grd1", 2, 12, "8")
+                     Enter(f, "grd1", 2, 13, "250")
+                     Click(f, "btnSave")
+
+                     Dim lines As String() = db.Query("HomeCo", "SELECT v.EntityType, s.Name, b.GodownName, a.Quantity, a.Rate, a.Amount, a.IsDeemedPositive FROM Vouchers v INNER JOIN InventoryAllocation a ON a.VouchersID = v.VouchersID INNER JOIN tblStockItem s ON s.ID = a.StockItemsID INNER JOIN BatchAllocations b ON b.VouchersID = v.VouchersID AND b.InventoryID = a.ID WHERE v.Reference = 'MFG-5' ORDER BY a.ID").Rows.Cast(Of DataRow)().Select(Function(r) String.Format("{0} {1} {2} {3:0} {4:0.00} {5:0.00} {6}", r(0), r(1), r(2), CDec(r(3)), CDec(r(4)), CDec(r(5)), CBool(r(6)))).ToArray()
+                     Assert.Equal(New String() {"ManufacturingJournal Dining Table Workshop 2 2500.00 5000.00 True", "ManufacturingJournal Table Top Workshop 2 1500.00 3000.00 False", "ManufacturingJournal Table Leg Workshop 8 250.00 2000.00 False"}, lines)
+
+                     Dim id As Integer = CInt(db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Reference = 'MFG-5'").Rows(0)(0))
+                     Using reopened As New BELMEVEL.Transaction.frmManufacturingJournal(id)
+                         reopened.Show()
+                         Assert.Equal("Dining Table 2", reopened.Controls.Find("cboProductList", True).Single().Text & " " & reopened.Controls.Find("txt_Qty", True).Single().Text)
+                         Assert.Equal(New String() {"Table Top|2|1500.00|3000.00", "Table Leg|8|250.00|2000.00"}, Rows(reopened, "grd1", 1, 11, 12, 13, 14))
                      End Using
                  End Sub)
     End Sub
