@@ -80,6 +80,7 @@ Public Class OtherVoucherWindowsTests
         db.Execute("HomeCo", "INSERT INTO tblStockItem (Name) VALUES ('Steel Rod')", "INSERT INTO tblGodown (Name) VALUES ('Main Store')", "INSERT INTO tblGodown (Name) VALUES ('Site Store')")
         WithMain(Sub(main)
                      Dim f As Form = OpenFromGallery(main, "Stock Journal")
+                     f.Controls.Find("DTP_VoucherDate", True).Single().Text = "10/06/2027"
                      f.Controls.Find("txt_ReferenceNo", True).Single().Text = "MOVE-1"
                      Assert.False(Enter(f, "grd1", 4, 1, "Copper Rod"))
                      Assert.True(Enter(f, "grd1", 4, 1, "Steel Rod"))
@@ -95,6 +96,7 @@ Public Class OtherVoucherWindowsTests
                      Dim lines As String() = db.Query("HomeCo", "SELECT v.EntityType, v.VoucherTypesID, v.Reference, s.Name, b.GodownName, a.Quantity, a.Amount, a.IsDeemedPositive FROM Vouchers v INNER JOIN InventoryAllocation a ON a.VouchersID = v.VouchersID INNER JOIN tblStockItem s ON s.ID = a.StockItemsID INNER JOIN BatchAllocations b ON b.VouchersID = v.VouchersID AND b.InventoryID = a.ID WHERE v.Reference = 'MOVE-1' ORDER BY a.ID").Rows.Cast(Of DataRow)().Select(Function(r) String.Format("{0} {1} {2} {3} {4} {5:0} {6:0} {7}", r(0), r(1), r(2), r(3), r(4), CDec(r(5)), CDec(r(6)), CBool(r(7)))).ToArray()
                      Assert.Equal(New String() {"StockJournal 23 MOVE-1 Steel Rod Main Store 10 500 False", "StockJournal 23 MOVE-1 Steel Rod Site Store 10 500 True"}, lines)
 
+                     Assert.Equal(New Date(2027, 6, 10), CDate(db.Query("HomeCo", "SELECT VoucherDate FROM Vouchers WHERE Reference = 'MOVE-1'").Rows(0)(0)))
                      Dim id As Integer = CInt(db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Reference = 'MOVE-1'").Rows(0)(0))
                      Using reopened As New BELMEVEL.Transaction.frmStockJournal(id)
                          reopened.Show()
@@ -115,6 +117,7 @@ Public Class OtherVoucherWindowsTests
         db.Execute("HomeCo", "INSERT INTO tblStockItem (Name) VALUES ('Pen')", "INSERT INTO tblStockItem (Name) VALUES ('Notebook')", "INSERT INTO LEDGER (Name, GroupsID) VALUES ('Counter Sales', 230)", "INSERT INTO LEDGER (Name, GroupsID) VALUES ('Till', 210)", "INSERT INTO tblTender (Name, LedgerID) SELECT 'Cash tender', ID FROM LEDGER WHERE Name = 'Till'")
         WithMain(Sub(main)
                      Dim f As Form = OpenFromGallery(main, "POS Invoice")
+                     f.Controls.Find("dtp_VoucherDate", True).Single().Text = "10/06/2027"
                      f.Controls.Find("txtInvoiceNo", True).Single().Text = "POS-77"
                      Enter(f, "POSCash", 1, 3, "Pen")
                      Enter(f, "POSCash", 1, 4, "2")
@@ -153,6 +156,7 @@ Public Class OtherVoucherWindowsTests
         db.Execute("HomeCo", "INSERT INTO tblStockItem (Name) VALUES ('Cement Bag')", "INSERT INTO tblGodown (Name) VALUES ('Yard')")
         WithMain(Sub(main)
                      Dim f As Form = OpenFromGallery(main, "Physical Stock")
+                     f.Controls.Find("DTP_VoucherDate", True).Single().Text = "10/06/2027"
                      f.Controls.Find("txt_Narration", True).Single().Text = "Year-end count"
                      Assert.False(Enter(f, "grd", 1, 2, "Sand Bag"))
                      Enter(f, "grd", 1, 2, "Cement Bag")
@@ -179,6 +183,7 @@ Public Class OtherVoucherWindowsTests
         db.Execute("HomeCo", "INSERT INTO tblStockItem (Name) VALUES ('Table Top')", "INSERT INTO tblStockItem (Name) VALUES ('Table Leg')", "INSERT INTO tblStockItem (Name) VALUES ('Dining Table')", "INSERT INTO tblGodown (Name) VALUES ('Workshop')")
         WithMain(Sub(main)
                      Dim f As Form = OpenFromGallery(main, "Manufacturing Journal")
+                     f.Controls.Find("DTP_VoucherDate", True).Single().Text = "10/06/2027"
                      f.Controls.Find("txt_ReferenceNo", True).Single().Text = "MFG-5"
                      CType(f.Controls.Find("cboProductList", True).Single(), ComboBox).Text = "Dining Table"
                      CType(f.Controls.Find("cboGodownList", True).Single(), ComboBox).Text = "Workshop"
@@ -200,6 +205,28 @@ Public Class OtherVoucherWindowsTests
                          Assert.Equal("Dining Table 2", reopened.Controls.Find("cboProductList", True).Single().Text & " " & reopened.Controls.Find("txt_Qty", True).Single().Text)
                          Assert.Equal(New String() {"Table Top|2|1500.00|3000.00", "Table Leg|8|250.00|2000.00"}, Rows(reopened, "grd1", 1, 11, 12, 13, 14))
                      End Using
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RecurringVouchersShareTheAmountOverTheRangeSkippingHolidaysAndAreSavedAsPayments()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name, GroupsID) VALUES ('Office Tea', 280)", "INSERT INTO LEDGER (Name, GroupsID) VALUES ('Petty Cash', 210)")
+        WithMain(Sub(main)
+                     Dim f As Form = OpenFromGallery(main, "Recurring Vouchers")
+                     CType(Field(f, "cmbExpense"), ComboBox).Text = "Office Tea"
+                     CType(Field(f, "cmbLedger"), ComboBox).Text = "Petty Cash"
+                     CType(Field(f, "txtBrAmount"), Control).Text = "90"
+                     CType(Field(f, "txtNarration"), Control).Text = "Tea for staff"
+                     CType(Field(f, "dtpFrom"), DateTimePicker).Value = New Date(2027, 6, 1)
+                     CType(Field(f, "dtpTo"), DateTimePicker).Value = New Date(2027, 6, 7)
+                     CType(Field(f, "txtMin"), NumericUpDown).Value = 2
+                     CType(Field(f, "txtMax"), NumericUpDown).Value = 2
+                     CType(Field(f, "chkSaturday"), CheckBox).Checked = True
+                     CType(Field(f, "cmdGenerate"), Button).PerformClick()
+
+                     Dim lines As String() = db.Query("HomeCo", "SELECT v.EntityType, v.VoucherDate, l.Name, a.Amount, a.DeemedPositive FROM Vouchers v INNER JOIN AccountingAllocations a ON a.VouchersID = v.VouchersID INNER JOIN LEDGER l ON l.ID = a.LedgerID WHERE v.Narration = 'Tea for staff' ORDER BY v.VoucherDate, a.AccountingAllocationsID").Rows.Cast(Of DataRow)().Select(Function(r) String.Format("{0} {1:yyyy-MM-dd} {2} {3:0.00} {4}", r(0), CDate(r(1)), r(2), CDec(r(3)), CBool(r(4)))).ToArray()
+                     Assert.Equal(New String() {"Payment 2027-06-01 Office Tea 30.00 True", "Payment 2027-06-01 Petty Cash 30.00 False", "Payment 2027-06-03 Office Tea 30.00 True", "Payment 2027-06-03 Petty Cash 30.00 False", "Payment 2027-06-07 Office Tea 30.00 True", "Payment 2027-06-07 Petty Cash 30.00 False"}, lines)
+                     Assert.Equal(3, CType(Field(f, "grd"), GridExtensions.DataEntryGrid).RowCount)
                  End Sub)
     End Sub
 
