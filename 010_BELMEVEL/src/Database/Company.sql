@@ -1639,3 +1639,15 @@ GO
 -- (GetFieldCaption of its display fields ITEM.Part_No, ITEM.Name).
 ALTER PROCEDURE Smart_List_Barcode_GetItems AS SELECT Part_No AS [Part No], Name FROM ITEM
 GO
+-- w15 (012 the other voucher windows: stock, manufacturing and physical stock journals, POS, commission,
+-- excise, quick payments, additional cost, recurring vouchers): the item lines of a voucher without ledgers
+-- (007 StockLines: InventoryAllocation under ledger 0) keep their side, 1 for a destination / inward line.
+ALTER TABLE InventoryAllocation ADD IsDeemedPositive bit NULL
+GO
+-- A ledger's type (012 frmPOS: 0 normal, 1 bill-wise tax ledgers it creates under Duties & Taxes).
+ALTER TABLE LEDGER ADD LedgerType int NULL
+GO
+-- The POS payment options' tender kinds (012 frmPOSPaymentOptions.GetTenderTypeDataTable reads SALESTYPE): the
+-- tenders of 013's tender master (tblTender) with the ledger each tender is paid into.
+CREATE VIEW SALESTYPE AS SELECT ID AS SALESTYPECODE, Name AS SALESTYPEDESC, LedgerID FROM tblTender
+GO
