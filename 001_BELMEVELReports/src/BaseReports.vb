@@ -271,12 +271,72 @@ Public Class BaseReports
         If gcBase IsNot Nothing AndAlso gcGT IsNot Nothing Then gcGT.LeftColIndex = gcBase.LeftColIndex
     End Sub
 
-    ''' <summary>Shows the print preview of the report's active grid.</summary>
-    Protected Sub Preview()
-        If ActiveGrid Is Nothing Then Return
-        Using dlg As New PrintPreviewDialog
-            dlg.Document = New GridPrintDocument(ActiveGrid, True)
-            dlg.ShowDialog(Me)
+    ''' <summary>Prints the report's active grid to the print preview window (frmPrintPreview), which it returns.</summary>
+    Public Function Preview() As frmPrintPreview
+        If ActiveGrid Is Nothing Then Return Nothing
+        Dim frm As New frmPrintPreview With {.grd = ActiveGrid, .ReportName = Text, .Settings = New PrintPageSettings, .Text = "Print Preview: " & Text}
+        frm.GeneratePreview()
+        frm.Show(Me)
+        Return frm
+    End Function
+
+    ''' <summary>The report as text, a line per shown row of the active grid, the cells apart by tabs.</summary>
+    Public Function GetReportText() As String
+        Dim g As GridControl = ActiveGrid
+        Dim lines As New List(Of String) From {Text}
+        If g IsNot Nothing Then
+            For r As Integer = 0 To g.RowCount
+                If g.Model.Rows(r).Hidden Then Continue For
+                Dim cells As IEnumerable(Of String) = Enumerable.Range(1, g.ColCount).Where(Function(c) g.Model.ColWidths(c) > 0 AndAlso Not g.Cols.Hidden(c)).Select(Function(c) g(r, c).Text)
+                If cells.Any(Function(t) t <> "") Then lines.Add(String.Join(vbTab, cells))
+            Next
+        End If
+        Return String.Join(Environment.NewLine, lines)
+    End Function
+
+    ''' <summary>
+    ''' E-mails the report: the e-mail dialog (DlgEmail) starts with the report's title as subject and
+    ''' its text as body; Send hands what it gives back to the mail component (CSLMail).
+    ''' </summary>
+    Public Sub EMail()
+        Using dlg As New DlgEmail(New MailMessage With {.Subject = Text, .Body = GetReportText()})
+            If dlg.ShowDialog(Me) <> DialogResult.OK Then Return
+            Dim message As MailMessage = dlg.GetMailMessage()
+            If message Is Nothing Then Return
+            Dim mail As New CSLMail.CSLMailClass With {.MailTitle = message.Subject, .MailBody = message.Body,
+                .MailToAddress = message.ToEmail & If(String.IsNullOrEmpty(message.CcEmail), "", "," & message.CcEmail)}
+            mail.Send()
+        End Using
+    End Sub
+
+    ''' <summary>Writes the confirmation letter of the ledger and period of the report's (day book) options and says where it is.</summary>
+    Public Function GenerateConfirmationLetter() As String
+        Using letter As New ConfirmationLetter With {.Options = Options, .GenerateFile = True}
+            If Not letter.HasData Then
+                MsgBox("The ledger has no entries in the period.", MsgBoxStyle.Information, "Confirmation Letter")
+                Return Nothing
+            End If
+            letter.Generate()
+            MsgBox("The letter is saved as " & letter.GeneratedFileName & ".", MsgBoxStyle.Information, "Confirmation Letter")
+            Return letter.GeneratedFileName
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Filters the report: the filter dialog (DlgFilter) gives conditions on the active grid's
+    ''' columns (by heading); the rows that do not meet them are hidden, the others shown.
+    ''' </summary>
+    Public Sub Filter()
+        Dim g As GridControl = ActiveGrid
+        If g Is Nothing Then Return
+        Using dlg As New DlgFilter
+            If dlg.ShowDialog(Me) <> DialogResult.OK Then Return
+            Dim heads As Integer() = Enumerable.Range(1, g.ColCount).ToArray()
+            For r As Integer = 1 To g.RowCount
+                Dim row As Integer = r
+                g.Model.Rows(r).Hidden = Not dlg.Matches(Function(heading) heads.Where(Function(c) String.Equals(g(0, c).Text, heading, StringComparison.OrdinalIgnoreCase)).Select(Function(c) g(row, c).Text).FirstOrDefault())
+            Next
+            g.Refresh()
         End Using
     End Sub
 
@@ -286,14 +346,20 @@ Public Class BaseReports
     End Sub
 
     ''' <summary>
-    ''' Opens the report's options dialog (found by name: DlgCR + the report's name without "frm")
-    ''' on the given tab with the report's options, and rebuilds the report when it closes with OK.
+    ''' Opens the report's options dialog (found by name: DlgCR + the report's name without "frm",
+    ''' else the dialog made for the options' type whose name is nearest the report's, else the base
+    ''' dialog: period and title) on the
+    ''' given tab with the report's options, and
+    ''' rebuilds the report over the options it gives back when it closes with OK.
     ''' </summary>
     Protected Sub ShowCustomize_Base(ByVal eTab As eTabIndex, ByVal iUserTabIndex As Integer, ByVal displayOptions As Object, Optional ByRef selectControl As Object = Nothing)
         Dim dlgType As Type = Me.GetType().Assembly.GetType(Me.GetType().Namespace & ".DlgCR" & Me.GetType().Name.Substring(3), False, True)
-        If dlgType Is Nothing Then Return
+        Dim report As String = Me.GetType().Name.Substring(3)
+        If dlgType Is Nothing AndAlso displayOptions IsNot Nothing Then dlgType = Me.GetType().Assembly.GetTypes().Where(Function(t) GetType(BaseDlgReportCustomize).IsAssignableFrom(t) AndAlso t.GetConstructors().Any(Function(c) c.GetParameters().Length > 0 AndAlso c.GetParameters()(0).ParameterType Is displayOptions.GetType())).
+            OrderByDescending(Function(t) Enumerable.Range(0, Math.Min(report.Length, t.Name.Length - 5)).TakeWhile(Function(i) Char.ToLower(report(i)) = Char.ToLower(t.Name(i + 5))).Count()).ThenBy(Function(t) t.Name).FirstOrDefault()
         Dim dlgObject As Object = Nothing
-        For Each ctor As Reflection.ConstructorInfo In dlgType.GetConstructors()
+        If dlgType Is Nothing Then dlgObject = New BaseDlgReportCustomize(displayOptions, False, False, True, eTab, iUserTabIndex)
+        For Each ctor As Reflection.ConstructorInfo In If(dlgObject Is Nothing, dlgType.GetConstructors(), New Reflection.ConstructorInfo() {})
             Dim ps As Reflection.ParameterInfo() = ctor.GetParameters()
             If ps.Length > 0 AndAlso displayOptions IsNot Nothing AndAlso ps(0).ParameterType.IsInstanceOfType(displayOptions) Then
                 Dim args(ps.Length - 1) As Object
@@ -305,13 +371,27 @@ Public Class BaseReports
                 Exit For
             End If
         Next
-        If dlgObject Is Nothing Then dlgObject = Activator.CreateInstance(dlgType)
+        If dlgObject Is Nothing Then dlgObject = If(dlgType.GetConstructor(Type.EmptyTypes) IsNot Nothing, Activator.CreateInstance(dlgType), New BaseDlgReportCustomize(displayOptions, False, False, True, eTab, iUserTabIndex))
         Using dlg As Form = CType(dlgObject, Form)
+            Dim baseDlg As BaseDlgReportCustomize = TryCast(dlg, BaseDlgReportCustomize)
+            If baseDlg IsNot Nothing Then
+                baseDlg.m_rptAssociatedReport = Me
+                baseDlg.prop = displayOptions
+            End If
             Dim customize As IReportCustomizeDialog = TryCast(dlg, IReportCustomizeDialog)
             If customize IsNot Nothing Then customize.UpdateControls(displayOptions)
             If dlg.ShowDialog(Me) = DialogResult.OK Then
-                If customize IsNot Nothing Then customize.UpdateReportParameters()
-                UpdateReport()
+                If customize IsNot Nothing Then
+                    Try
+                        customize.UpdateReportParameters()
+                    Catch ex As BELMEVELException
+                        MessageBox.Show(Me, ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        Return
+                    End Try
+                    Dim changed As Object = customize.GetObjectToSerialize()
+                    If changed IsNot Nothing Then CType(Me, IReportForm).SetParam(changed)
+                End If
+                CType(Me, IReportForm).UpdateReport()
             End If
         End Using
     End Sub
@@ -347,6 +427,9 @@ Public Class BaseReports
         Dim menu As New ContextMenu
         menu.MenuItems.Add("&Customize...", Sub(s, e) ShowCustomizeDlg(eTabIndex.Default, 0, Nothing))
         menu.MenuItems.Add("Print Pre&view", Sub(s, e) Preview())
+        menu.MenuItems.Add("&E-mail...", Sub(s, e) EMail())
+        menu.MenuItems.Add("&Filter...", Sub(s, e) Filter())
+        If TypeOf Options Is ParamDayBook Then menu.MenuItems.Add("Confirmation &Letter", Sub(s, e) GenerateConfirmationLetter())
         menu.MenuItems.Add("&Refresh", Sub(s, e) RefreshReport(Me))
         Return menu
     End Function
@@ -390,6 +473,16 @@ Public Class BaseReports
             Next
         End If
         ResizeCtrl()
+    End Sub
+
+    ''' <summary>Once the window has loaded, its grids without a right-click menu of their own get the report's (CreateContextMenu).</summary>
+    Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+        MyBase.OnLoad(e)
+        Dim grids As GridControl() = GetGrids()
+        If grids Is Nothing Then Return
+        For Each g As GridControl In grids
+            If g IsNot Nothing AndAlso g.ContextMenu Is Nothing AndAlso g.ContextMenuStrip Is Nothing Then g.ContextMenu = CreateContextMenu()
+        Next
     End Sub
 
     ''' <summary>A quantity with the given decimal places followed by its unit symbol, e.g. "12.50 Kg".</summary>
@@ -532,6 +625,7 @@ Public Class BaseReports
     End Function
 
     Public Overridable Sub ShowCustomize(ByVal eTab As eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements IReportForm.ShowCustomize
+        ShowCustomize_Base(eTab, iUserTabIndex, Options, selectControl)
     End Sub
 
     Public Overridable Sub ResizeToFit() Implements IReportForm.ResizeToFit

@@ -81,7 +81,7 @@ Public NotInheritable Class CompanyConnect
     ''' Brings one master into the table: the stored row of the same name (the Name column, else
     ''' the first text column; for a master without a name, of the same key) takes the values,
     ''' else a new row is added, keeping the key given when no row holds it yet, so the masters
-    ''' that refer to it (a ledger's group) still find it.
+    ''' that refer to it (a ledger's group) still find it. Columns the table computes are left out.
     ''' </summary>
     Public Shared Sub import(ByVal table As String, ByVal values As IDictionary(Of String, String))
         Dim t As String = "[" & table.Replace("]", "]]") & "]"
@@ -97,7 +97,7 @@ Public NotInheritable Class CompanyConnect
         Dim given As New List(Of DataColumn)
         For Each kv As KeyValuePair(Of String, String) In values
             Dim c As DataColumn = dt.Columns(kv.Key)
-            If c Is Nothing OrElse given.Contains(c) Then Continue For
+            If c Is Nothing OrElse given.Contains(c) OrElse (c.ReadOnly AndAlso Not c.AutoIncrement) Then Continue For
             c.ReadOnly = False
             row(c) = If(kv.Value = "" AndAlso c.DataType IsNot GetType(String), DBNull.Value, CObj(kv.Value))
             given.Add(c)
