@@ -51,7 +51,8 @@ Namespace UI
                 Using d As FileDialog = If(export, CType(New SaveFileDialog, FileDialog), New OpenFileDialog)
                     d.Filter = "XML Files (*.xml)|*.xml"
                     If d.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
-                    If export Then Call New BELMEVEL.Masters.MasterXML().Export(BELMEVEL.Masters.eMaster.AllMasters, d.FileName) Else Call New BELMEVEL.Masters.MasterXML().ImportAllMasters(GetDatabase(), IO.File.ReadAllText(d.FileName))
+                    ' The export reads the company the masters' XML is connected to: the open one.
+                    If export Then BELMEVEL.Masters.CompanyConnect.connect(GetDatabase()) : Call New BELMEVEL.Masters.MasterXML().Export(BELMEVEL.Masters.eMaster.AllMasters, d.FileName) Else Call New BELMEVEL.Masters.MasterXML().ImportAllMasters(GetDatabase(), IO.File.ReadAllText(d.FileName))
                 End Using
                 Exit Sub
             End If
