@@ -1600,11 +1600,13 @@ GO
 -- (VoucherType.TypeOfVoucher), stock item, godown (its first batch line), and Direction: 1 goods in
 -- (its ledger line is a debit: purchase, credit note, receipt note, rejections in), -1 goods out
 -- (a credit: sales, debit note, delivery note, rejections out), 0 for kinds that move no stock
--- (orders, quotations, indents, plans, memos); OrderNo is the order an invoice names (InvoiceOrderList).
+-- (orders, quotations, indents, plans, memos); a line with no ledger (stock and manufacturing journals,
+-- physical stock: 007 StockLines) goes in when IsDeemedPositive; OrderNo is the order an invoice names (InvoiceOrderList).
 CREATE VIEW StockVoucherLines AS
 SELECT i.InventoryAllocationID AS LineID, v.VouchersID, v.VoucherNumber, v.VoucherDate, v.VoucherTypesID, t.Name AS VoucherTypeName,
  t.TypeOfVoucher AS Kind, v.PartyLedgerID, v.PartyName, v.Narration, i.LedgerID, i.StockItemsID, s.Name AS ItemName, i.Quantity, i.Rate, i.Amount,
  CASE WHEN t.TypeOfVoucher IN (5, 7, 8, 12, 13, 14, 21, 22) THEN 0
+  WHEN i.LedgerID = 0 THEN CASE WHEN i.IsDeemedPositive = 1 THEN 1 ELSE -1 END
   WHEN (SELECT MAX(CAST(a.DeemedPositive AS int)) FROM AccountingAllocations a WHERE a.VouchersID = v.VouchersID AND a.LedgerID = i.LedgerID) = 1 THEN 1 ELSE -1 END AS Direction,
  (SELECT MIN(b.GodownName) FROM BatchAllocations b WHERE b.VouchersID = v.VouchersID AND b.LedgerID = i.LedgerID AND b.InventoryID = i.ID) AS GodownName,
  (SELECT MIN(o.PurchaseOrderNo) FROM InvoiceOrderList o WHERE o.VouchersID = v.VouchersID) AS OrderNo
