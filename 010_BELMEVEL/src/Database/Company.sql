@@ -1602,6 +1602,9 @@ GO
 -- (a credit: sales, debit note, delivery note, rejections out), 0 for kinds that move no stock
 -- (orders, quotations, indents, plans, memos); a line with no ledger (stock and manufacturing journals,
 -- physical stock: 007 StockLines) goes in when IsDeemedPositive; OrderNo is the order an invoice names (InvoiceOrderList).
+-- (w15) an item line with no ledger keeps its side: 1 for a destination / inward line.
+ALTER TABLE InventoryAllocation ADD IsDeemedPositive bit NULL
+GO
 CREATE VIEW StockVoucherLines AS
 SELECT i.InventoryAllocationID AS LineID, v.VouchersID, v.VoucherNumber, v.VoucherDate, v.VoucherTypesID, t.Name AS VoucherTypeName,
  t.TypeOfVoucher AS Kind, v.PartyLedgerID, v.PartyName, v.Narration, i.LedgerID, i.StockItemsID, s.Name AS ItemName, i.Quantity, i.Rate, i.Amount,
@@ -1643,9 +1646,8 @@ ALTER PROCEDURE Smart_List_Barcode_GetItems AS SELECT Part_No AS [Part No], Name
 GO
 -- w15 (012 the other voucher windows: stock, manufacturing and physical stock journals, POS, commission,
 -- excise, quick payments, additional cost, recurring vouchers): the item lines of a voucher without ledgers
--- (007 StockLines: InventoryAllocation under ledger 0) keep their side, 1 for a destination / inward line.
-ALTER TABLE InventoryAllocation ADD IsDeemedPositive bit NULL
-GO
+-- (007 StockLines: InventoryAllocation under ledger 0) keep their side in InventoryAllocation.IsDeemedPositive
+-- (1 for a destination / inward line; added before the w17 view StockVoucherLines, which reads it).
 -- A ledger's type (012 frmPOS: 0 normal, 1 bill-wise tax ledgers it creates under Duties & Taxes).
 ALTER TABLE LEDGER ADD LedgerType int NULL
 GO
