@@ -16,12 +16,12 @@ Public Class EditCostCentre
 
     End Sub
     Public Function Save() As Boolean Implements IEditMasters.Save
-        Return True
+        Return SaveRows(dt, "tblCostCentre", "ID")
     End Function
     Public Function Title() As String Implements IEditMasters.Title
         Return WindowView.GetWindowNameByFormID(WindowView.GetCurrentForm)
     End Function
     Public Function UniqueIdentifier() As String Implements IEditMasters.UniqueIdentifier
-        Return "StockGroupMaster"
+        Return "CostCentreMaster"
     End Function
 End Class

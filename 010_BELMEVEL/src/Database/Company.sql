@@ -1600,11 +1600,16 @@ GO
 -- (VoucherType.TypeOfVoucher), stock item, godown (its first batch line), and Direction: 1 goods in
 -- (its ledger line is a debit: purchase, credit note, receipt note, rejections in), -1 goods out
 -- (a credit: sales, debit note, delivery note, rejections out), 0 for kinds that move no stock
--- (orders, quotations, indents, plans, memos); OrderNo is the order an invoice names (InvoiceOrderList).
+-- (orders, quotations, indents, plans, memos); a line with no ledger (stock and manufacturing journals,
+-- physical stock: 007 StockLines) goes in when IsDeemedPositive; OrderNo is the order an invoice names (InvoiceOrderList).
+-- (w15) an item line with no ledger keeps its side: 1 for a destination / inward line.
+ALTER TABLE InventoryAllocation ADD IsDeemedPositive bit NULL
+GO
 CREATE VIEW StockVoucherLines AS
 SELECT i.InventoryAllocationID AS LineID, v.VouchersID, v.VoucherNumber, v.VoucherDate, v.VoucherTypesID, t.Name AS VoucherTypeName,
  t.TypeOfVoucher AS Kind, v.PartyLedgerID, v.PartyName, v.Narration, i.LedgerID, i.StockItemsID, s.Name AS ItemName, i.Quantity, i.Rate, i.Amount,
  CASE WHEN t.TypeOfVoucher IN (5, 7, 8, 12, 13, 14, 21, 22) THEN 0
+  WHEN i.LedgerID = 0 THEN CASE WHEN i.IsDeemedPositive = 1 THEN 1 ELSE -1 END
   WHEN (SELECT MAX(CAST(a.DeemedPositive AS int)) FROM AccountingAllocations a WHERE a.VouchersID = v.VouchersID AND a.LedgerID = i.LedgerID) = 1 THEN 1 ELSE -1 END AS Direction,
  (SELECT MIN(b.GodownName) FROM BatchAllocations b WHERE b.VouchersID = v.VouchersID AND b.LedgerID = i.LedgerID AND b.InventoryID = i.ID) AS GodownName,
  (SELECT MIN(o.PurchaseOrderNo) FROM InvoiceOrderList o WHERE o.VouchersID = v.VouchersID) AS OrderNo
@@ -1638,4 +1643,38 @@ GO
 -- Barcode labels (011 frmCustomize): the items as the label window's item columns name them
 -- (GetFieldCaption of its display fields ITEM.Part_No, ITEM.Name).
 ALTER PROCEDURE Smart_List_Barcode_GetItems AS SELECT Part_No AS [Part No], Name FROM ITEM
+GO
+-- w15 (012 the other voucher windows: stock, manufacturing and physical stock journals, POS, commission,
+-- excise, quick payments, additional cost, recurring vouchers): the item lines of a voucher without ledgers
+-- (007 StockLines: InventoryAllocation under ledger 0) keep their side in InventoryAllocation.IsDeemedPositive
+-- (1 for a destination / inward line; added before the w17 view StockVoucherLines, which reads it).
+-- A ledger's type (012 frmPOS: 0 normal, 1 bill-wise tax ledgers it creates under Duties & Taxes).
+ALTER TABLE LEDGER ADD LedgerType int NULL
+GO
+-- The POS payment options' tender kinds (012 frmPOSPaymentOptions.GetTenderTypeDataTable reads SALESTYPE): the
+-- tenders of 013's tender master (tblTender) with the ledger each tender is paid into.
+CREATE VIEW SALESTYPE AS SELECT ID AS SALESTYPECODE, Name AS SALESTYPEDESC, LedgerID FROM tblTender
+GO
+
+-- w13 (013 master tools on the tables the screens write: the Excel ledger list reads the ledgers
+-- the ledger screen keeps in LEDGER)
+DROP TABLE S_MST_LEDGER
+GO
+CREATE VIEW S_MST_LEDGER AS SELECT ID AS MNUMBER, Name AS Lm_Name FROM LEDGER
+GO
+-- The stock items the Excel stock item import adds to tblStockItem, with the stock groups, categories,
+-- manufacturers, units of measure, alternate units and VAT classes it looks up or adds (013 ImportFromExcel.ImportStockItem).
+ALTER TABLE tblStockItem ADD StockGroupName nvarchar(255) NULL, StockCategoryName nvarchar(255) NULL, ManufacturerName nvarchar(255) NULL, ReorderLevel decimal(18,4) NULL, StockUOMCoefficient decimal(18,4) NULL, NumberOfUnits decimal(18,4) NULL, BatchApplicable bit NULL, SerialApplicable bit NULL, RateOfConversion decimal(18,4) NULL, UOM nvarchar(50) NULL, ConversionRate decimal(18,4) NULL, ActivateOn datetime NULL, CreatedOn datetime NULL, CreatedBy nvarchar(255) NULL, ModifiedOn datetime NULL, ModifiedBy nvarchar(255) NULL, Tax_ID int NULL, TaxName nvarchar(255) NULL, HSCode nvarchar(50) NULL, SubItemOf nvarchar(255) NULL
+GO
+ALTER TABLE StockGroup ADD Active bit NULL
+GO
+ALTER TABLE tblStockCategory ADD Active bit NULL
+GO
+ALTER TABLE tblManufacturer ADD Active bit NULL
+GO
+ALTER TABLE tblUnitOfMeasurements ADD Active bit NULL, AddNew bit NULL, UQC nvarchar(50) NULL, UnitOfMeasure nvarchar(100) NULL, BaseUnitID int NULL, AlternateUnitID int NULL, CoefficientOfUnit decimal(18,4) NULL, Narration nvarchar(255) NULL
+GO
+CREATE TABLE AlternateUnits (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, BaseUnit nvarchar(50) NULL, AlternateUnit nvarchar(50) NULL, ConversionForBase decimal(18,4) NULL, ReorderValue decimal(18,4) NULL)
+GO
+CREATE TABLE Taxes (Tax_ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, TaxName nvarchar(255) NULL, Active bit NULL)
 GO
