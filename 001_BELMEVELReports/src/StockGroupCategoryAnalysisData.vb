@@ -40,21 +40,47 @@ Imports Syncfusion.Grid.Grouping
 
     'get the Data
     Public Function GetData() As Object Implements IReportData.GetData
-        Return Nothing
+        Return Putdata()
     End Function
-
     'get /set the Options
     Public Property Options() As Object Implements IReportData.Options
         Get
-            Return Nothing
+            Return Displayoptions
         End Get
         Set(ByVal Value As Object)
+            Displayoptions = CType(Value, ParamCategoryAnalysis)
         End Set
     End Property
 
-
+    ''' <summary>
+    ''' The stock groups (or categories, as the options analyse by) of the stock items, as their
+    ''' items name them (tblStockItem.StockGroupName / StockCategoryName; Primary when none), each
+    ''' with what its items took in (quantity, value) and sent out (quantity, value billed) over the
+    ''' options' period, the items under it, and the totals.
+    ''' </summary>
     Private Function Putdata() As Collection.StockAnalysis.MainRow
-        Return Nothing
+        Dim main As New Collection.StockAnalysis.MainRow With {.StockAnalysisRows = New Collection.StockAnalysis.StockAnalysisRowArrayList}
+        Dim column As String = If(Displayoptions.AnalysisBy = eAnalysisBy.StockCategory, "StockCategoryName", "StockGroupName")
+        Dim names As New Dictionary(Of Integer, String)
+        For Each r As DataRow In New DBMisc().GetDataTableSQL("SELECT ID, " & column & " AS Under FROM tblStockItem").Rows
+            names(CInt(r("ID"))) = If(IsDBNull(r("Under")) OrElse r("Under").ToString() = "", "Primary", r("Under").ToString())
+        Next
+        Dim items As DataRow() = ReportsCore.modDeclare.GetStockBalances(Displayoptions.StartDate, Displayoptions.EndDate).Select().Where(Function(r) CDec(r("InQuantity")) <> 0 OrElse CDec(r("OutQuantity")) <> 0).ToArray()
+        For Each g As IGrouping(Of String, DataRow) In items.GroupBy(Function(r) names(CInt(r("ID")))).OrderBy(Function(x) x.Key)
+            Dim group As New Collection.StockAnalysis.StockAnalysisRow With {.Particulars = g.Key, .StockItemRows = New Collection.StockAnalysis.StockItemRowArrayList}
+            For Each r As DataRow In g
+                Dim item As New Collection.StockAnalysis.StockItemRow With {.ID = CInt(r("ID")), .Particulars = r("Name").ToString(), .InQty = CDec(r("InQuantity")), .InValue = CDec(r("InAmount")), .OutQty = CDec(r("OutQuantity")), .OutValue = CDec(r("Sales"))}
+                If item.InQty <> 0 Then item.InRate = Math.Round(item.InValue / item.InQty, 2)
+                If item.OutQty <> 0 Then item.OutRate = Math.Round(item.OutValue / item.OutQty, 2)
+                group.StockItemRows.Add(item)
+                group.InQty += item.InQty : group.InValue += item.InValue : group.OutQty += item.OutQty : group.OutValue += item.OutValue
+            Next
+            If group.InQty <> 0 Then group.InRate = Math.Round(group.InValue / group.InQty, 2)
+            If group.OutQty <> 0 Then group.OutRate = Math.Round(group.OutValue / group.OutQty, 2)
+            main.StockAnalysisRows.Add(group)
+            main.InQtyTotal += group.InQty : main.InValueTotal += group.InValue : main.OutQtyTotal += group.OutQty : main.OutValueTotal += group.OutValue
+        Next
+        Return main
     End Function
 
     Private Sub GetShapeNew()

@@ -24,20 +24,29 @@ Partial Class frmCategoryAnalysis
         ToolTip1 = New System.Windows.Forms.ToolTip(components)
         pnlGridContainer = New System.Windows.Forms.Panel()
         grdGT = New GridExtensions.MyGridControl
+        grd = New GridExtensions.MyGridControl
         SuspendLayout()
         '
         'pnlGridContainer
         '
         pnlGridContainer.Name = "pnlGridContainer"
+        pnlGridContainer.Dock = System.Windows.Forms.DockStyle.Fill
+        pnlGridContainer.Controls.Add(grd)
+        pnlGridContainer.Controls.Add(grdGT)
+        grd.Name = "grd"
+        grd.Dock = System.Windows.Forms.DockStyle.Fill
         '
         'grdGT
         '
         grdGT.Name = "grdGT"
+        grdGT.Dock = System.Windows.Forms.DockStyle.Bottom
+        grdGT.Height = 40
         '
         'frmCategoryAnalysis
         '
         Me.ClientSize = New System.Drawing.Size(392, 358)
         Me.Name = "frmCategoryAnalysis"
+        Me.Controls.Add(pnlGridContainer)
         ResumeLayout(False)
 
     End Sub

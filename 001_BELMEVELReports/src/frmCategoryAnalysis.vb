@@ -58,7 +58,25 @@ Imports Syncfusion.Windows.Forms.Grid
 
 #Region " Header "
 
+    ''' <summary>The columns: particulars, then inwards and outwards (quantity, rate, value) as the options show them.</summary>
     Private Sub PrepareGridHeader()
+        ColCount = lStartCol + 5
+        grd.ColCount = ColCount
+        For c As Integer = 1 To lStartCol - 1
+            grd.ColWidths(c) = 0
+        Next
+        grd(0, lStartCol).Text = If(DisplayOptions.AnalysisBy = eAnalysisBy.StockCategory, "Stock Category", "Stock Group")
+        grd.ColWidths(lStartCol) = 220
+        InwardQty = lStartCol + 1 : InwardRate = lStartCol + 2 : InwardValue = lStartCol + 3
+        OutwardQty = lStartCol + 4 : OutwardRate = lStartCol + 5 : OutwardValue = lStartCol + 6
+        grd.ColCount = OutwardValue
+        Dim heads As String() = {"Inwards Qty", "Inwards Rate", "Inwards Value", "Outwards Qty", "Outwards Rate", "Outwards Value"}
+        For i As Integer = 0 To 5
+            Dim c As Integer = InwardQty + i
+            grd(0, c).Text = heads(i)
+            grd.ColWidths(c) = 100
+            grd.Cols.Hidden(c) = Not (If(i < 3, DisplayOptions.ShowInwards, DisplayOptions.ShowOutwards) AndAlso {DisplayOptions.ShowQuantities, DisplayOptions.ShowRates, DisplayOptions.ShowValues}(i Mod 3))
+        Next
     End Sub
 
     Private Sub PutHeader(ByRef lRow As Integer)
@@ -71,7 +89,22 @@ Imports Syncfusion.Windows.Forms.Grid
     ''' <summary>
     ''' Datarow and Level are ByRef, so the caller sees the advanced row and level afterwards.
     ''' </summary>
+    ''' <summary>Each group (or category) of ParentRow from row Datarow on, with its items when detailed.</summary>
     Private Sub FillData(ByVal ParentRow As MainRow, ByRef Datarow As Integer, ByRef Level As Integer)
+        For Each row As StockAnalysisRow In ParentRow.StockAnalysisRows
+            FillCategoryDetail(row, Datarow, Level)
+            If DisplayOptions.ShowDetailed Then FillItemDetails(row.StockItemRows, Datarow, Level + 1)
+        Next
+    End Sub
+
+    ''' <summary>One row: its name indented by level and its figures.</summary>
+    Private Sub PutRow(ByRef Datarow As Integer, ByVal Level As Integer, ByVal name As String, ByVal figures As Decimal())
+        grd.RowCount = Datarow
+        grd(Datarow, lStartCol).Text = Space(Level * 3) & name
+        For i As Integer = 0 To 5
+            If figures(i) <> 0 Then grd(Datarow, InwardQty + i).Text = figures(i).ToString("N2")
+        Next
+        Datarow += 1
     End Sub
 
     ''' <summary>
@@ -79,15 +112,31 @@ Imports Syncfusion.Windows.Forms.Grid
     ''' caller. FillBatchDetails takes Level ByRef.
     ''' </summary>
     Private Sub FillCategoryDetail(ByVal Row As StockAnalysisRow, ByRef Datarow As Integer, ByVal Level As Integer)
+        PutRow(Datarow, Level, Row.Particulars, {Row.InQty, Row.InRate, Row.InValue, Row.OutQty, Row.OutRate, Row.OutValue})
     End Sub
 
     Private Sub FillItemDetails(ByVal Row As StockItemRowArrayList, ByRef Datarow As Integer, ByVal Level As Integer, Optional ByVal Bool As Boolean = True)
+        For Each item As StockItemRow In Row
+            PutRow(Datarow, Level, item.Particulars, {item.InQty, item.InRate, item.InValue, item.OutQty, item.OutRate, item.OutValue})
+        Next
     End Sub
 
     Private Sub FillBatchDetails(ByVal GodownRows As GodownRowArrayList, ByRef DataRow As Integer, ByRef Level As Integer)
     End Sub
 
+    ''' <summary>The totals in the grand-total grid, under the report's columns.</summary>
     Private Sub FillGrandTotal(ByVal ParentRow As MainRow)
+        grdGT.ColCount = grd.ColCount
+        grdGT.RowCount = 0
+        For c As Integer = 1 To grd.ColCount
+            grdGT.ColWidths(c) = grd.ColWidths(c)
+            grdGT.Cols.Hidden(c) = grd.Cols.Hidden(c)
+        Next
+        grdGT(0, lStartCol).Text = "Grand Total"
+        grdGT(0, InwardQty).Text = ParentRow.InQtyTotal.ToString("N2")
+        grdGT(0, InwardValue).Text = ParentRow.InValueTotal.ToString("N2")
+        grdGT(0, OutwardQty).Text = ParentRow.OutQtyTotal.ToString("N2")
+        grdGT(0, OutwardValue).Text = ParentRow.OutValueTotal.ToString("N2")
     End Sub
 
     Private Sub ExpandGroup(ByRef nRow As Integer)
@@ -141,7 +190,7 @@ Imports Syncfusion.Windows.Forms.Grid
     ''' Private, so it can be called only through an ICustomizable reference.
     ''' </summary>
     Private Sub ShowCustomize(ByVal eTab As BELMEVEL.eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements BELMEVEL.ICustomizable.ShowCustomize
-
+        ShowCustomize_Base(eTab, iUserTabIndex, DisplayOptions, selectControl)
     End Sub
 
 #End Region
@@ -185,11 +234,22 @@ Imports Syncfusion.Windows.Forms.Grid
 #End Region
 
 #Region " IReportForm "
+    ''' <summary>The groups (or categories) with their inwards and outwards over the period (StockGroupCategoryAnalysisData), the grand total below.</summary>
     Public Sub UpdateReport() Implements BELMEVEL.IReportForm.UpdateReport
+        Dim data As MainRow
+        Using source As New StockGroupCategoryAnalysisData With {.Options = DisplayOptions}
+            data = CType(source.GetData(), MainRow)
+        End Using
+        PrepareGridHeader()
+        grd.RowCount = 0
+        lStartRow = 1
+        FillData(data, lStartRow, 0)
+        FillGrandTotal(data)
+        Me.Text = GetReportTitle()
     End Sub
 
     Public Overloads Sub SetParam(Optional ByVal fileName As String = "") Implements BELMEVEL.IReportForm.SetParam
-        If DisplayOptions Is Nothing Then SetParam(New ParamCategoryAnalysis)
+        If DisplayOptions Is Nothing Then SetParam(New ParamCategoryAnalysis With {.ReportName = "Stock Group Analysis", .ShowInwards = True, .ShowOutwards = True, .ShowQuantities = True, .ShowRates = True, .ShowValues = True, .ShowDetailed = True})
         DisplayOptions.SetValue_Filename(fileName)
     End Sub
 
@@ -200,6 +260,7 @@ Imports Syncfusion.Windows.Forms.Grid
     Public Overloads Sub SetParam(ByVal Options As Object) Implements BELMEVEL.IReportForm.SetParam
         'set local
         DisplayOptions = CType(Options, ParamCategoryAnalysis)
+        MyBase.Options = Options
         'set form 
         Me.Text = DisplayOptions.ReportName
     End Sub
@@ -209,6 +270,7 @@ Imports Syncfusion.Windows.Forms.Grid
     End Sub
 
     Public Function GetReportTitle() As String Implements BELMEVEL.IReportForm.GetReportTitle
+        Return If(DisplayOptions.AnalysisBy = eAnalysisBy.StockCategory, "Stock Category Analysis", "Stock Group Analysis")
     End Function
 
     Public Function GetDateRange() As String Implements BELMEVEL.IReportForm.GetDateRange

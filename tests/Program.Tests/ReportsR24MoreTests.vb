@@ -80,4 +80,22 @@ Public Class ReportsR24MoreTests
                                      Assert.Equal({"Outstanding Sales Orders", "Widget A 8-Dec-2026 SO-1 Customer Alpha 10.00 10.00 80.00 800.00", "Total 10.00 10.00 800.00"}, ReportsR24Tests.Rows(Grid(report, "grd"), cols))
                                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub R28GroupAnalysisSumsTheItemsOfEachStockGroupAndF12NarrowsIt()
+        ' The stock group as the Excel stock item import writes it (013 ImportStockItem).
+        ReportsR24Tests.db.Execute("StockCo", "UPDATE tblStockItem SET StockGroupName = 'Hardware' WHERE Name = 'Widget A'")
+        ReportsR24Tests.WithMain(Sub(main)
+                                     Dim report As Form = ReportsR24Tests.Open("CategoryAnalysis")
+                                     Dim cols As Integer() = Enumerable.Range(4, 7).ToArray()
+                                     Assert.Equal({"Hardware 10.00 50.00 500.00 7.00 80.00 560.00", "Widget A 10.00 50.00 500.00 7.00 80.00 560.00", "Primary 7.00 100.00 700.00 2.00 200.00 400.00", "Gadget B 7.00 100.00 700.00 2.00 200.00 400.00"},
+                                                  ReportsR24Tests.Rows(Grid(report, "grd"), cols).Select(Function(r) r.Trim()))
+                                     ReportsR24Tests.Customize(main, Sub(dlg)
+                                                                         ReportsR24Tests.Period(dlg, New Date(2026, 12, 1), New Date(2026, 12, 31))
+                                                                         CType(Field(dlg, "chkShowDetailed"), CheckBox).Checked = False
+                                                                     End Sub)
+                                     Assert.Equal({"Hardware 10.00 50.00 500.00 4.00 80.00 320.00", "Primary 5.00 100.00 500.00 2.00 200.00 400.00"}, ReportsR24Tests.Rows(Grid(report, "grd"), cols))
+                                     Assert.Equal("Grand Total 15.00 1,000.00 6.00 720.00", String.Join(" ", cols.Select(Function(c) Grid(report, "grdGT")(0, c).Text).Where(Function(t) t <> "")))
+                                 End Sub)
+    End Sub
 End Class
