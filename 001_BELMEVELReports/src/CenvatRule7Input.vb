@@ -43,7 +43,9 @@ Public Class CenvatRule7Input
 #End Region
 
 #Region " Overloaded Functions "
+    ''' <summary>The default options: printed with the designed margins.</summary>
     Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
+        DisplayOptions = New ParamCENVATRule7 With {.PrintArea = New ArrayList From {False, False, False}}
     End Sub
 #End Region
 

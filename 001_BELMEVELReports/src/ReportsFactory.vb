@@ -50,17 +50,23 @@ Public Class ReportsFactory
 	End Enum
 
        ''' <summary>
-       ''' Opens report Name (this part's window frm &amp; Name, whose options are Param &amp; Name) over the
-       ''' options oParam (Nothing: its saved options) as a window of the main window (App.MainForm);
+       ''' Opens report Name (this part's window frm &amp; Name, or Name, whose options are Param &amp; Name) over the
+       ''' options oParam (Nothing: its saved options) as a window of the main window (App.MainForm),
+       ''' a printed report (XtraReport) in its preview;
        ''' e = Param or Report hands back the options or the report window instead of showing it.
        ''' </summary>
        Public Function ShowReport(ByVal Name As String, ByVal oParam As Object, Optional ByVal e As eTypeOfObjectToReturn = eTypeOfObjectToReturn.None) As Object
-           Dim t As Type = GetType(ReportsFactory).Assembly.GetTypes().FirstOrDefault(Function(x) x.Name.Equals("frm" & Name, StringComparison.OrdinalIgnoreCase) AndAlso GetType(IReportForm).IsAssignableFrom(x))
+           Dim t As Type = GetType(ReportsFactory).Assembly.GetTypes().Where(Function(x) (x.Name.Equals("frm" & Name, StringComparison.OrdinalIgnoreCase) OrElse x.Name.Equals(Name, StringComparison.OrdinalIgnoreCase)) AndAlso GetType(IReportForm).IsAssignableFrom(x)).OrderBy(Function(x) x.Name.Length).LastOrDefault()
            If t Is Nothing Then Return Nothing
            Dim report As IReportForm = CType(Activator.CreateInstance(t), IReportForm)
            If oParam Is Nothing Then report.SetParam() Else report.SetParam(oParam)
            If e = eTypeOfObjectToReturn.Param Then Return oParam
            If e = eTypeOfObjectToReturn.Report Then Return report
+           If TypeOf report Is DevExpress.XtraReports.UI.XtraReport Then
+               report.UpdateReport()
+               CType(report, DevExpress.XtraReports.UI.XtraReport).ShowPreview()
+               Return report
+           End If
            Dim frm As Form = CType(report, Form)
            frm.MdiParent = TryCast(App.MainForm, Form)
            frm.Show()

@@ -98,4 +98,35 @@ Public Class ReportsR24MoreTests
                                      Assert.Equal("Grand Total 15.00 1,000.00 6.00 720.00", String.Join(" ", cols.Select(Function(c) Grid(report, "grdGT")(0, c).Text).Where(Function(t) t <> "")))
                                  End Sub)
     End Sub
+
+    ''' <summary>The report windows not named frm* are in the gallery and open (the printed ones in their preview, closed here) without an exception.</summary>
+    <Fact>
+    Public Sub TheGalleryListsAndOpensTheReportWindowsOfAnyName()
+        Dim names As New List(Of String)
+        For Each item As ListViewItem In CType(Field(New BELMEVEL.UI.ReportForm(), "lvReports"), ListView).Items
+            names.Add(item.Text)
+        Next
+        Dim others As String() = {"CenvatRule7Input", "DutyPayableReport", "DutyPayableToCentralExcise", "DutyRecivableReport", "ExciseFormRG23D", "StockLedgerForCaptiveUse"}
+        Assert.Empty(others.Except(names))
+        Dim failed As New List(Of String)
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToArray()
+                                       box.Close()
+                                   Next
+                               End Sub
+        timer.Start()
+        ReportsR24Tests.WithMain(Sub(main)
+                                     For Each name As String In others
+                                         Try
+                                             Dim report As Form = ReportsR24Tests.Open(name)
+                                             If report IsNot Nothing Then report.Close()
+                                         Catch ex As Exception
+                                             failed.Add(name & ": " & ex.ToString())
+                                         End Try
+                                     Next
+                                 End Sub)
+        timer.Dispose()
+        Assert.Empty(failed)
+    End Sub
 End Class

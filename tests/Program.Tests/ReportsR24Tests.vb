@@ -94,7 +94,7 @@ Public Class ReportsR24Tests
 
     ''' <summary>Opens report name as the reports gallery does (its saved options).</summary>
     Friend Shared Function Open(ByVal name As String) As Form
-        Return CType(New ReportsFactory().ShowReport(name, Nothing), Form)
+        Return TryCast(New ReportsFactory().ShowReport(name, Nothing), Form)
     End Function
 
     ''' <summary>Presses F12 on the main window and answers the options dialog that opens with answer.</summary>

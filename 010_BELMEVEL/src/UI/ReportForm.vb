@@ -13,13 +13,13 @@ Namespace UI
 
         Private WithEvents lvReports As New ListView With {.Dock = DockStyle.Fill, .View = View.List, .MultiSelect = False, .Sorting = SortOrder.Ascending}
 
-        ''' <summary>Lists every report window of the reports part (ReportsFactory opens report X as its window frmX), not a base window others build on.</summary>
+        ''' <summary>Lists every report window of the reports part, whatever its name (ReportsFactory opens report X as its window frmX or X), not a base window others build on.</summary>
         Public Sub New()
             Text = "Reports"
             Controls.Add(lvReports)
             Dim types As Type() = GetType(BELMEVEL.Reports.ReportsFactory).Assembly.GetTypes()
             For Each t As Type In types
-                If t.Name.StartsWith("frm") AndAlso Not t.IsAbstract AndAlso GetType(IReportForm).IsAssignableFrom(t) AndAlso Not types.Any(Function(x) x.BaseType Is t) Then lvReports.Items.Add(t.Name.Substring(3))
+                If Not t.IsAbstract AndAlso GetType(IReportForm).IsAssignableFrom(t) AndAlso Not types.Any(Function(x) x.BaseType Is t) Then lvReports.Items.Add(If(t.Name.StartsWith("frm"), t.Name.Substring(3), t.Name))
             Next
         End Sub
 

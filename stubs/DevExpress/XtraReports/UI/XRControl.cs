@@ -8,8 +8,11 @@ using DevExpress.XtraPrinting;
 
 namespace DevExpress.XtraReports.UI
 {
-    public class XRControl : Component
+    public class XRControl : Component, ISupportInitialize
     {
+        /// <summary>The designer's batch of settings (nothing to defer here).</summary>
+        public void BeginInit() { }
+        public void EndInit() { }
         public string Name { get; set; }
         public string Text { get; set; }
         public Font Font { get; set; }
