@@ -129,4 +129,16 @@ Public Class ReportsR24MoreTests
         timer.Dispose()
         Assert.Empty(failed)
     End Sub
+
+    <Fact>
+    Public Sub R26ItemMonthlySummaryShowsEachMonthsMovementAndF12SetsThePeriod()
+        ReportsR24Tests.WithMain(Sub(main)
+                                     Dim report As Form = ReportsR24Tests.Open("StockItemMonthlySummary")
+                                     Assert.Equal("Stock Item Monthly Summary: Gadget B", report.Text)
+                                     Dim cols As Integer() = Enumerable.Range(1, 7).ToArray()
+                                     Assert.Equal({"December 2026 5.00 500.00 2.00 186.67 13.00 1,213.33", "January 2027 2.00 200.00 0.00 0.00 15.00 1,411.76", "Grand Total 7.00 700.00 2.00 186.67"}, ReportsR24Tests.Rows(Grid(report, "grd"), cols))
+                                     ReportsR24Tests.Customize(main, Sub(dlg) ReportsR24Tests.Period(dlg, New Date(2026, 12, 1), New Date(2026, 12, 31)))
+                                     Assert.Equal({"December 2026 5.00 500.00 2.00 186.67 13.00 1,213.33", "Grand Total 5.00 500.00 2.00 186.67"}, ReportsR24Tests.Rows(Grid(report, "grd"), cols))
+                                 End Sub)
+    End Sub
 End Class
