@@ -141,4 +141,18 @@ Public Class ReportsR24MoreTests
                                      Assert.Equal({"December 2026 5.00 500.00 2.00 186.67 13.00 1,213.33", "Grand Total 5.00 500.00 2.00 186.67"}, ReportsR24Tests.Rows(Grid(report, "grd"), cols))
                                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub R30StockAgeingSplitsTheStockOnHandByAgeFirstInFirstOut()
+        ReportsR24Tests.WithMain(Sub(main)
+                                     Dim report As Form = ReportsR24Tests.Open("StockAgeing")
+                                     CType(report, IReportForm).SetParam(New ParamNewStockAgeingAnalysis With {.EndDate = New Date(2027, 1, 31)})
+                                     CType(report, IReportForm).UpdateReport()
+                                     Assert.Equal("Stock Ageing Analysis as on 31-Jan-2027", report.Text)
+                                     Dim cols As Integer() = Enumerable.Range(1, 7).ToArray()
+                                     Assert.Equal({"Gadget B 15.00 2.00 5.00 0.00 0.00 8.00", "Widget A 23.00 0.00 10.00 0.00 0.00 13.00", "Grand Total 38.00 2.00 15.00 0.00 0.00 21.00"}, ReportsR24Tests.Rows(Grid(report, "grd"), cols))
+                                     ReportsR24Tests.Customize(main, Sub(dlg) CType(Field(dlg, "chkShowAmount"), CheckBox).Checked = True)
+                                     Assert.Equal("Gadget B 1,420.00 200.00 500.00 0.00 0.00 720.00", ReportsR24Tests.Rows(Grid(report, "grd"), cols)(0))
+                                 End Sub)
+    End Sub
 End Class

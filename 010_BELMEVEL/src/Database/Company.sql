@@ -1678,3 +1678,7 @@ CREATE TABLE AlternateUnits (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, BaseUnit
 GO
 CREATE TABLE Taxes (Tax_ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, TaxName nvarchar(255) NULL, Active bit NULL)
 GO
+-- w17b (001 reports R24-R46, more): the ageing styles the stock ageing options list
+-- (001 DlgCRStockAgeing.FillAgeingStyleCombo): the one the report ages by (Datas.StockAgeingAnalysisManager).
+CREATE PROCEDURE spAPReportsGetAgeingStyleInfo AS SELECT 1 AS StyleID, 'Days: 0-30, 31-60, 61-90, 91-180, over 180' AS AgeingName
+GO
