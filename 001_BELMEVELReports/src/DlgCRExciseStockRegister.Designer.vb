@@ -23,10 +23,14 @@ Partial Class DlgCRExciseStockRegister
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.lblStockItem = New System.Windows.Forms.Label With {.Name = "lblStockItem", .Text = "Stock Item", .Location = New System.Drawing.Point(8, 11), .AutoSize = True}
+        Me.cboStockItem = New BELMEVEL.UI.Controls.AutoCompleteCombo With {.Name = "cboStockItem", .Location = New System.Drawing.Point(80, 8), .Size = New System.Drawing.Size(260, 21)}
         '
         'DlgCRExciseStockRegister
         '
-
+        Me.Controls.Add(Me.lblStockItem)
+        Me.Controls.Add(Me.cboStockItem)
+        Me.Text = "Excise Stock Register"
     End Sub
 #End Region
 

@@ -49,8 +49,9 @@ Public Class DlgCRExciseStockRegister
         DisplayOptions = CType(prop, ParamExciseStockRegister)
     End Sub
 
+    ''' <summary>The stock item chosen.</summary>
     Public Sub UpdateReportParameters() Implements IReportCustomizeDialog.UpdateReportParameters
-
+        If cboStockItem.SelectedValue IsNot Nothing Then DisplayOptions.StockItemID = CInt(cboStockItem.SelectedValue)
     End Sub
 
 

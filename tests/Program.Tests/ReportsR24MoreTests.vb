@@ -155,4 +155,21 @@ Public Class ReportsR24MoreTests
                                      Assert.Equal("Gadget B 1,420.00 200.00 500.00 0.00 0.00 720.00", ReportsR24Tests.Rows(Grid(report, "grd"), cols)(0))
                                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub R42ExciseStockRegisterListsTheItemsReceiptsAndIssuesAndF12PicksTheItem()
+        ReportsR24Tests.WithMain(Sub(main)
+                                     Dim report As Form = ReportsR24Tests.Open("ExciseStockRegister")
+                                     Assert.Equal("Excise Stock Register: Gadget B", report.Text)
+                                     Dim cols As Integer() = Enumerable.Range(1, 15).ToArray()
+                                     Assert.Equal({"1 P-1 / 5-Dec-2026 Supplier Beta Purchase 5.00 100.00 500.00 0.00 0.00", "2 S-1 / 10-Dec-2026 Customer Alpha Sales 2.00 0.00",
+                                                   "3 RN-1 / 6-Jan-2027 Supplier Beta Receipt Note 2.00 100.00 200.00 0.00 0.00"}, ReportsR24Tests.Rows(Grid(report, "grd"), cols))
+                                     ReportsR24Tests.Customize(main, Sub(dlg)
+                                                                         ReportsR24Tests.Period(dlg, New Date(2026, 12, 1), New Date(2027, 1, 31))
+                                                                         CType(Field(dlg, "cboStockItem"), ComboBox).SelectedValue = ReportsR24Tests.Ids("Widget A")
+                                                                     End Sub)
+                                     Assert.Equal("Excise Stock Register: Widget A", report.Text)
+                                     Assert.Equal("Grand Total 10.00 500.00 0.00 7.00 0.00", String.Join(" ", cols.Select(Function(c) Grid(report, "grdGT")(0, c).Text).Where(Function(t) t <> "")))
+                                 End Sub)
+    End Sub
 End Class

@@ -1682,3 +1682,6 @@ GO
 -- (001 DlgCRStockAgeing.FillAgeingStyleCombo): the one the report ages by (Datas.StockAgeingAnalysisManager).
 CREATE PROCEDURE spAPReportsGetAgeingStyleInfo AS SELECT 1 AS StyleID, 'Days: 0-30, 31-60, 61-90, 91-180, over 180' AS AgeingName
 GO
+-- w17b: the stock items as the excise stock register's options list them (001 DlgCRExciseStockRegister: T_STOCKITEM).
+CREATE VIEW T_STOCKITEM AS SELECT ID AS StockItemID, Name AS ItemName FROM tblStockItem
+GO
