@@ -311,13 +311,25 @@ Public Class BaseReports
 
     ''' <summary>Writes the confirmation letter of the ledger and period of the report's (day book) options and says where it is.</summary>
     Public Function GenerateConfirmationLetter() As String
-        Using letter As New ConfirmationLetter With {.Options = Options, .GenerateFile = True}
+        Return GenerateLetter(New ConfirmationLetter, "Confirmation Letter", "The ledger has no entries in the period.", Options)
+    End Function
+
+    ''' <summary>Writes the outstanding letter of the ledger of the (bills receivable) options and says where it is.</summary>
+    Public Function GenerateOutstandingLetter(ByVal billsOptions As Object) As String
+        Return GenerateLetter(New OutstandingLetter, "Outstanding Letter", "The ledger has no bills outstanding.", billsOptions)
+    End Function
+
+    ''' <summary>Writes letter over the options (or says there is nothing for it, noData) and says where it is.</summary>
+    Private Function GenerateLetter(ByVal letter As BaseWordExport, ByVal caption As String, ByVal noData As String, ByVal letterOptions As Object) As String
+        Using letter
+            letter.Options = letterOptions
+            letter.GenerateFile = True
             If Not letter.HasData Then
-                MsgBox("The ledger has no entries in the period.", MsgBoxStyle.Information, "Confirmation Letter")
+                MsgBox(noData, MsgBoxStyle.Information, caption)
                 Return Nothing
             End If
             letter.Generate()
-            MsgBox("The letter is saved as " & letter.GeneratedFileName & ".", MsgBoxStyle.Information, "Confirmation Letter")
+            MsgBox("The letter is saved as " & letter.GeneratedFileName & ".", MsgBoxStyle.Information, caption)
             Return letter.GeneratedFileName
         End Using
     End Function
@@ -430,6 +442,8 @@ Public Class BaseReports
         menu.MenuItems.Add("&E-mail...", Sub(s, e) EMail())
         menu.MenuItems.Add("&Filter...", Sub(s, e) Filter())
         If TypeOf Options Is ParamDayBook Then menu.MenuItems.Add("Confirmation &Letter", Sub(s, e) GenerateConfirmationLetter())
+        ' A report that writes a letter of its own (CreateLetter) offers it.
+        If Me.GetType().GetMethod("CreateLetter", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).DeclaringType IsNot GetType(BaseReports) Then menu.MenuItems.Add("&Letter", Sub(s, e) CreateLetter())
         menu.MenuItems.Add("&Refresh", Sub(s, e) RefreshReport(Me))
         Return menu
     End Function

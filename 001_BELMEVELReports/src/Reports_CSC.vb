@@ -501,7 +501,17 @@ Public Class OutstandingLetter
         ' An explicit base call is required here too, because the base constructor needs an
         ' argument.
         MyBase.New(Nothing)
+        WML = LetterMarkup
     End Sub
+
+    ''' <summary>The letter: the company's reminder of the party's bills still pending, listed in a table.</summary>
+    Private Const LetterMarkup As String = "<?xml version=""1.0""?><w:wordDocument xmlns:w=""http://schemas.microsoft.com/office/word/2003/wordml""><w:body>" &
+        "<w:p><w:r><w:t>«CompanyName»</w:t></w:r></w:p><w:p><w:r><w:t>«Date»</w:t></w:r></w:p><w:p><w:r><w:t>To «LedgerName»</w:t></w:r></w:p>" &
+        "<w:p><w:r><w:t>Sub: Bills outstanding</w:t></w:r></w:p>" &
+        "<w:p><w:r><w:t>The bills below are still outstanding in our books, «Total» in all. Kindly arrange to settle them.</w:t></w:r></w:p>" &
+        "<w:tbl><w:tr><w:tc><w:p><w:r><w:t>Bill</w:t></w:r></w:p></w:tc><w:tc><w:p><w:r><w:t>Date</w:t></w:r></w:p></w:tc><w:tc><w:p><w:r><w:t>Pending</w:t></w:r></w:p></w:tc></w:tr>" &
+        "<w:tr><w:tc><w:p><w:r><w:t>«Row.Bill»</w:t></w:r></w:p></w:tc><w:tc><w:p><w:r><w:t>«Row.Date»</w:t></w:r></w:p></w:tc><w:tc><w:p><w:r><w:t>«Row.Pending»</w:t></w:r></w:p></w:tc></w:tr></w:tbl>" &
+        "<w:p><w:r><w:t>Yours faithfully, for «CompanyName»</w:t></w:r></w:p></w:body></w:wordDocument>"
 
     ''' <summary>
     ''' Constructor
@@ -518,16 +528,18 @@ Public Class OutstandingLetter
 
     Public Overrides ReadOnly Property HasData() As Boolean
         Get
-            
+            LoadData()
+            Return data.VoucherRowDetail.Count > 0
         End Get
     End Property
 
     Public Overrides Property GeneratedFileName() As String
         Get
-          
+            If MyBase.GeneratedFileName = "" Then Return IO.Path.Combine(IO.Path.GetTempPath(), "Outstanding Letter - " & LedgerName & ".xml")
+            Return MyBase.GeneratedFileName
         End Get
         Set(ByVal Value As String)
-           
+            MyBase.GeneratedFileName = Value
         End Set
     End Property
 
@@ -535,13 +547,34 @@ Public Class OutstandingLetter
 
 #Region "Methods"
 
+    ''' <summary>
+    ''' The options' ledger (bills receivable options: LedgerID) and its bills still pending: each
+    ''' bill reference of its lines on live vouchers (BillAllocations), debits less credits.
+    ''' </summary>
     Private Sub LoadData()
+        param = CType(Options, ParamBillsReceivables)
+        LedgerName = CStr(New DBMisc().ExecuteQueryReturnField("SELECT Name FROM LEDGER WHERE ID = @p0", param.LedgerID) & "")
+        data = New Collection.OutStanding.OutStandingRow With {.VoucherRowDetail = New Collection.OutStanding.VoucherRowCollection}
+        For Each r As DataRow In New DBMisc().GetDataTableSQL("SELECT b.Name, MIN(ISNULL(b.BillDate, v.VoucherDate)) AS BillDate, " &
+                "SUM(CASE WHEN (SELECT MAX(CAST(a.DeemedPositive AS int)) FROM AccountingAllocations a WHERE a.VouchersID = b.VouchersID AND a.LedgerID = b.LedgerID) = 1 THEN b.Amount ELSE -b.Amount END) AS Pending " &
+                "FROM BillAllocations b INNER JOIN Vouchers v ON v.VouchersID = b.VouchersID WHERE b.LedgerID = @p0 AND v.IsCancelled = 0 AND v.IsOptional = 0 GROUP BY b.Name ORDER BY MIN(ISNULL(b.BillDate, v.VoucherDate))", param.LedgerID).Rows
+            If CDec(r("Pending")) = 0 Then Continue For
+            data.VoucherRowDetail.Add(New Collection.OutStanding.VoucherRow With {.RefernceNo = r("Name").ToString(), .BillDate = CDate(r("BillDate")), .Pending = CDec(r("Pending")), .LedgerName = LedgerName})
+            data.PendingTotal += CDec(r("Pending"))
+        Next
     End Sub
+
+    ''' <summary>Amount with Dr (receivable) or Cr.</summary>
+    Private Shared Function DrCr(ByVal amount As Decimal) As String
+        Return Math.Abs(amount).ToString("N2") & If(amount >= 0, " Dr", " Cr")
+    End Function
 
     ''' <summary>
     ''' Same order as the other letters: shared replacement first, then this letter's own tags.
     ''' </summary>
     Protected Overrides Sub ReplaceBodyTags()
+        Fields("LedgerName") = LedgerName
+        Fields("Total") = DrCr(data.PendingTotal)
         MyBase.ReplaceBodyTags()
     End Sub
 
@@ -549,6 +582,11 @@ Public Class OutstandingLetter
     End Sub
 
     Protected Overrides Sub ProcessRepeatingRows()
+        LoadData()
+        Rows.Clear()
+        For Each r As Collection.OutStanding.VoucherRow In data.VoucherRowDetail
+            Rows.Add(New Dictionary(Of String, String) From {{"Bill", r.RefernceNo}, {"Date", r.BillDate.ToString("d-MMM-yyyy")}, {"Pending", DrCr(r.Pending)}})
+        Next
         MyBase.ProcessRepeatingRows()
     End Sub
 

@@ -289,7 +289,9 @@ Partial Public Class frmBillsReceivables
         Return Me.DisplayOptions.strWindowID
     End Function
 
+    ''' <summary>The outstanding letter of the options' ledger.</summary>
     Protected Overrides Sub CreateLetter()
+        GenerateOutstandingLetter(DisplayOptions)
     End Sub
 
 #End Region

@@ -172,4 +172,25 @@ Public Class ReportsR24MoreTests
                                      Assert.Equal("Grand Total 10.00 500.00 0.00 7.00 0.00", String.Join(" ", cols.Select(Function(c) Grid(report, "grdGT")(0, c).Text).Where(Function(t) t <> "")))
                                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub R46TheBillsReceivablesLedgerGetsAnOutstandingLetter()
+        Dim sale As Integer = CInt(ReportsR24Tests.db.Query("StockCo", "SELECT VouchersID FROM Vouchers WHERE VoucherNumber = 'S-1'").Rows(0)(0))
+        ReportsR24Tests.db.ExecuteWith("StockCo", "DELETE FROM BillAllocations WHERE Name = 'S-1'")
+        ReportsR24Tests.db.ExecuteWith("StockCo", "INSERT INTO BillAllocations (VouchersID, Name, BillType, Amount, BillDate, LedgerID) VALUES (@p0, 'S-1', 1, 720, '2026-12-10', @p1)", sale, ReportsR24Tests.Ids("Customer Alpha"))
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "Outstanding Letter - Customer Alpha.xml")
+        If IO.File.Exists(file) Then IO.File.Delete(file)
+        ReportsR24Tests.WithMain(Sub(main)
+                                     Dim report As BaseReports = CType(ReportsR24Tests.Open("BillsReceivables"), BaseReports)
+                                     CType(report, IReportForm).SetParam(New ParamBillsReceivables With {.LedgerID = ReportsR24Tests.Ids("Customer Alpha")})
+                                     Dim menu As ContextMenu = report.GetGrids()(0).ContextMenu
+                                     ReportsR24Tests.Answer(Of Form)(Sub() menu.MenuItems.Cast(Of MenuItem)().Single(Function(m) m.Text = "&Letter").PerformClick(), Sub(box) box.Close())
+                                 End Sub)
+        Dim letter As New Xml.XmlDocument
+        letter.Load(file)
+        Dim text As String() = letter.GetElementsByTagName("w:t").Cast(Of Xml.XmlNode)().Select(Function(n) n.InnerText).ToArray()
+        Assert.Contains("To Customer Alpha", text)
+        Assert.Contains("The bills below are still outstanding in our books, 720.00 Dr in all. Kindly arrange to settle them.", text)
+        Assert.Equal({"S-1", "10-Dec-2026", "720.00 Dr"}, text.SkipWhile(Function(t) t <> "Pending").Skip(1).Take(3))
+    End Sub
 End Class
