@@ -13,8 +13,9 @@ Imports GridExtensions
 #End Region
 
 ''' <summary>
-''' Implements IVoucherPrint, but every member here returns at once or returns a default, so
-''' printing through this class lays out no grid.
+''' Prints an accounting voucher: its header (company, type, number, date, reference), its lines
+''' (ledger, debit or credit, stock items) and its footer (totals, amount in words, narration) in
+''' three grids. Most members still return at once or return a default.
 ''' </summary>
 Public Class AccountsPrinting
     Implements IVoucherPrint
@@ -101,25 +102,74 @@ Public Class AccountsPrinting
         LoadData()
     End Sub
 
+    ''' <summary>Fills the header, details and footer grids from the voucher v (an accounting voucher).</summary>
     Public Sub LoadData() Implements IVoucherPrint.LoadData
-        Exit Sub
-
+        Dim gv As DRADEREL.GeneralVoucher = TryCast(v, DRADEREL.GeneralVoucher)
+        If gv Is Nothing OrElse HeaderGrid Is Nothing Then Exit Sub
+        Dim db As New BELMEVEL.DBMisc
+        SetupGridHeader()
+        HeaderGrid(1, 1).Text = BELMEVEL.GetDatabase()
+        HeaderGrid(2, 1).Text = CStr(db.ExecuteQueryReturnField("SELECT Name FROM VoucherType WHERE VoucherType_Id = @p0", gv.VoucherTypeID) & "") & " No. " & gv.VoucherNumber
+        HeaderGrid(2, 2).Text = "Dated " & gv.VoucherDate.ToString("dd-MMM-yyyy")
+        If settings Is Nothing OrElse settings.VoucherRef OrElse gv.Reference <> String.Empty Then HeaderGrid(3, 1).Text = "Ref: " & gv.Reference
+        SetupGridDetails()
+        Dim debit, credit As Decimal
+        For Each AA As DRADEREL.AccountingAllocation In gv.AccountingAllocations
+            Dim r As Integer = DetailsGrid.RowCount + 1
+            DetailsGrid.RowCount = r
+            DetailsGrid(r, 1).Text = CStr(db.ExecuteQueryReturnField("SELECT Name FROM LEDGER WHERE ID = @p0", AA.LedgerID) & "")
+            DetailsGrid(r, If(AA.IsDeemedPositive, 2, 3)).Text = AA.Amount.ToString("N2")
+            DetailsGrid(r, If(AA.IsDeemedPositive, 2, 3)).HorizontalAlignment = GridHorizontalAlignment.Right
+            If AA.IsDeemedPositive Then debit += AA.Amount Else credit += AA.Amount
+            For Each IA As DRADEREL.InventoryAllocation In AA.List_InventoryAllocations
+                DetailsGrid.RowCount += 1
+                DetailsGrid(DetailsGrid.RowCount, 1).Text = "    " & CStr(db.ExecuteQueryReturnField("SELECT Name FROM tblStockItem WHERE ID = @p0", IA.StockItemID) & "") & "  " & IA.Quantity.ToString("0.##") & " x " & IA.Rate.ToString("N2") & " = " & IA.Amount.ToString("N2")
+            Next
+        Next
+        TotalAmount = debit
+        SetupGridFooter()
+        FooterGrid(1, 1).Text = "Total"
+        FooterGrid(1, 2).Text = debit.ToString("N2")
+        FooterGrid(1, 3).Text = credit.ToString("N2")
+        FooterGrid(2, 1).Text = "Amount (in words): " & New Num2Words().Convert(TotalAmount)
+        If settings Is Nothing OrElse settings.IsNarrations Then FooterGrid(3, 1).Text = "Narration: " & gv.Narration
     End Sub
 
+    ''' <summary>Three rows of two columns: company; voucher type and number, date; reference.</summary>
     Public Sub SetupGridHeader() Implements IVoucherPrint.SetupGridHeader
-        Exit Sub
+        HeaderGrid.ColCount = 2
+        HeaderGrid.RowCount = 3
+        HeaderGrid.ColWidths(1) = 400
+        HeaderGrid.ColWidths(2) = 200
     End Sub
 
     Private Sub StockJournalDetails(ByVal row As Integer)
         Exit Sub
     End Sub
 
+    ''' <summary>The column captions Particulars, Debit, Credit; a row per line follows.</summary>
     Public Sub SetupGridDetails() Implements IVoucherPrint.SetupGridDetails
-        Exit Sub
+        DetailsGrid.ColCount = 3
+        DetailsGrid.RowCount = 1
+        DetailsGrid.ColWidths(1) = 400
+        DetailsGrid.ColWidths(2) = 100
+        DetailsGrid.ColWidths(3) = 100
+        DetailsGrid(1, 1).Text = "Particulars"
+        DetailsGrid(1, 2).Text = "Debit"
+        DetailsGrid(1, 3).Text = "Credit"
+        DetailsGrid(1, 2).HorizontalAlignment = GridHorizontalAlignment.Right
+        DetailsGrid(1, 3).HorizontalAlignment = GridHorizontalAlignment.Right
     End Sub
 
+    ''' <summary>The totals row, the amount in words and the narration, in the details' columns.</summary>
     Public Sub SetupGridFooter() Implements IVoucherPrint.SetupGridFooter
-        Exit Sub
+        FooterGrid.ColCount = 3
+        FooterGrid.RowCount = 3
+        FooterGrid.ColWidths(1) = 400
+        FooterGrid.ColWidths(2) = 100
+        FooterGrid.ColWidths(3) = 100
+        FooterGrid(1, 2).HorizontalAlignment = GridHorizontalAlignment.Right
+        FooterGrid(1, 3).HorizontalAlignment = GridHorizontalAlignment.Right
     End Sub
 
     Public Sub ResizeGrids() Implements IVoucherPrint.ResizeGrids

@@ -85,6 +85,7 @@ Partial Public Class GridContainerNew : Implements IDisposable
         Me.gridControl1 = New Syncfusion.Windows.Forms.Grid.GridControl
         Me.gridControl2 = New Syncfusion.Windows.Forms.Grid.GridControl
         Me.gridControl3 = New Syncfusion.Windows.Forms.Grid.GridControl
+        Me.pd = New VoucherPrintDocument
 
     End Sub
 
@@ -484,8 +485,25 @@ Partial Public Class GridContainerNew : Implements IDisposable
     Private Sub xpp_getdocument(ByVal sender As Object, ByRef pd2 As VoucherPrintDocument) Handles xpp.getdocument
     End Sub
 
+    ''' <summary>Fills the voucher's grids and shows them on the document in the print preview.</summary>
     Public Sub Launch()
-        ' Moved to CallerApp.vb
+        LoadData()
+        xpp = New frmPrintPreview With {.GrdContainer = Me}
+        If pd.PrinterSettings.IsValid Then
+            Preview()
+            xpp.PrintPreviewControl1.Document = pd
+        Else
+            ' With no printer installed the page (A4 at 100 dpi) is drawn here and shown as the preview's picture.
+            ApplyInvoiceTemplates(pd)
+            Dim page As New Bitmap(827, 1169)
+            Using g As Graphics = Graphics.FromImage(page)
+                g.Clear(Color.White)
+                pd._PrintPage(New PrintPageEventArgs(g, New Rectangle(50, 50, 727, 1069), New Rectangle(0, 0, 827, 1169), Nothing))
+            End Using
+            xpp.PrintPreviewControl1.BackgroundImage = page
+        End If
+        xpp.ShowDialog()
+        xpp.Dispose()
     End Sub
 
     Friend Function svgReplacement(ByVal svg As String) As String
@@ -672,8 +690,23 @@ Public Class VoucherPrintDocument
     Public Event MeasureFooterHeight(ByVal sender As Object, ByRef height As Single)
     Public Event MeasureHeaderWidth(ByVal sender As Object, ByRef width As Single)
 
+    ''' <summary>Draws the grid's cells (their text, in their columns' widths) from X, Y; the height drawn.</summary>
     Private Function PaintGrid(ByVal grd As Syncfusion.Windows.Forms.Grid.GridControl, ByVal g As Graphics, ByVal X As Integer, ByVal Y As Integer, ByVal bDetails As Boolean) As Integer
-        Return 0
+        If grd Is Nothing Then Return 0
+        Dim top As Integer = Y
+        Using font As New Font("Arial", 9), bold As New Font("Arial", 9, FontStyle.Bold)
+            For r As Integer = 1 To grd.RowCount
+                Dim left As Integer = X
+                For c As Integer = 1 To grd.ColCount
+                    Dim cell As Syncfusion.Windows.Forms.Grid.GridStyleInfo = grd(r, c)
+                    Dim align As New StringFormat With {.Alignment = If(cell.HorizontalAlignment = Syncfusion.Windows.Forms.Grid.GridHorizontalAlignment.Right, StringAlignment.Far, StringAlignment.Near)}
+                    g.DrawString(cell.Text, If(bDetails AndAlso r = 1, bold, font), Brushes.Black, New RectangleF(left, Y, grd.ColWidths(c), grd.RowHeights(r)), align)
+                    left += grd.ColWidths(c)
+                Next
+                Y += grd.RowHeights(r)
+            Next
+        End Using
+        Return Y - top
     End Function
 
     Private Function GetRepeatedRows() As Integer
@@ -693,13 +726,20 @@ Public Class VoucherPrintDocument
     Private Sub _QueryPageSettings(ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs)
     End Sub
 
-    Private Sub _PrintPage(ByVal ev As System.Drawing.Printing.PrintPageEventArgs)
+    ''' <summary>Prints the header, the details and the footer one below the other within the margins.</summary>
+    Friend Sub _PrintPage(ByVal ev As System.Drawing.Printing.PrintPageEventArgs)
+        Dim y As Integer = ev.MarginBounds.Top
+        y += PaintGrid(Header, ev.Graphics, ev.MarginBounds.Left, y, False) + 10
+        y += PaintGrid(Details, ev.Graphics, ev.MarginBounds.Left, y, True) + 10
+        PaintGrid(Footer, ev.Graphics, ev.MarginBounds.Left, y, False)
+        ev.HasMorePages = False
     End Sub
 
     Private Sub VoucherPrintDocument_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs)
     End Sub
 
-    Private Sub VoucherPrintDocument_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub VoucherPrintDocument_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles Me.PrintPage
+        _PrintPage(e)
     End Sub
 
     Private Sub VoucherPrintDocument_EndPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs)

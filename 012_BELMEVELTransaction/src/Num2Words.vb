@@ -1,6 +1,7 @@
 ''' <summary>
-''' Spells amounts from 0 to 999 in words; for example, 345 gives "Three Hundred and Fourty Five
-''' Only".
+''' Spells amounts in words, counting in thousands, lakhs and crores; for example, 345 gives
+''' "Three Hundred and Forty Five Only" and 1234.50 "Rupees One Thousand Two Hundred and Thirty
+''' Four And Fifty Only" (the paise after And).
 ''' </summary>
 Public Class Num2Words
     Dim mNos() As String
@@ -9,25 +10,13 @@ Public Class Num2Words
     End Sub
 
     Public Function Convert(ByVal pAmount As Decimal) As String
-        Dim lStrData As String = CStr(pAmount)
-        Dim lResult As String = ""
+        Dim rupees As Integer = CInt(Math.Truncate(pAmount))
+        Dim paise As Integer = CInt(Math.Round((pAmount - rupees) * 100))
+        Dim lResult As String = AmtCnvrt(rupees, "")
 
-        ' CStr formats with the current culture, so the "." test only finds a fraction where the
-        ' decimal separator is a period.
-        If lStrData.IndexOf(".") <> -1 Then
-            lResult = " Rupees " & AmtCnvrt(CInt(Left(lStrData, lStrData.IndexOf("."))), "")
+        If paise <> 0 Then lResult = "Rupees " & lResult & " And " & AmtCnvrt(paise, "")
 
-            lStrData = Mid(lStrData, lStrData.IndexOf(".") + 2)
-            If lStrData.Length = 1 Then
-                lResult = lResult & " " & AmtCnvrt(CInt(lStrData), " ") & " and "
-            Else
-                lResult = lResult & " And " & AmtCnvrt(CInt(lStrData), " ")
-            End If
-        Else
-            lResult = Trim(AmtCnvrt(CInt(pAmount), ""))
-        End If
-
-        Return lResult & " Only"
+        Return String.Join(" ", (lResult & " Only").Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries))
     End Function
 
     Public Function Convert(ByVal pAmount As Decimal, ByVal Symbol As String, ByVal DecimalSymbol As String) As String
@@ -48,13 +37,19 @@ Public Class Num2Words
             Return (pStr & lString)
         End If
         If pNo < 100 Then
-            Return ("and " & lString & " " & AmtCnvrt((pNo Mod 10), pStr))
+            Return (lString & " " & AmtCnvrt((pNo Mod 10), pStr))
         End If
         If pNo < 1000 Then
-            Return (AmtCnvrt(pNo \ 100, pStr) & " Hundred " & AmtCnvrt(pNo Mod 100, pStr))
+            Return (AmtCnvrt(pNo \ 100, pStr) & " Hundred " & If(pNo Mod 100 = 0, "", "and ") & AmtCnvrt(pNo Mod 100, pStr))
+        End If
+        If pNo < 100000 Then
+            Return (AmtCnvrt(pNo \ 1000, pStr) & " Thousand " & AmtCnvrt(pNo Mod 1000, pStr))
+        End If
+        If pNo < 10000000 Then
+            Return (AmtCnvrt(pNo \ 100000, pStr) & " Lakh " & AmtCnvrt(pNo Mod 100000, pStr))
         End If
 
-        Return (pStr & lString)
+        Return (AmtCnvrt(pNo \ 10000000, pStr) & " Crore " & AmtCnvrt(pNo Mod 10000000, pStr))
     End Function
 
     Private Sub FillNumbers()
@@ -84,7 +79,7 @@ Public Class Num2Words
         mNos(19) = "Nineteen"
         mNos(20) = "Twenty"
         mNos(30) = "Thirty"
-        mNos(40) = "Fourty"
+        mNos(40) = "Forty"
         mNos(50) = "Fifty"
         mNos(60) = "Sixty"
         mNos(70) = "Seventy"

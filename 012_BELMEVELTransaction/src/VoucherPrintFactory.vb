@@ -42,22 +42,21 @@ Public Class VoucherPrintFactory
         Return New TemplateToString With {.v = voucher}
     End Function
 
-    ''' <summary>
-    ''' No constructor stores its arguments, so VouchersID, voucher and voucherTypeDetail keep their
-    ''' defaults until the caller sets them.
-    ''' </summary>
+    ''' <summary>The print of the saved voucher with that ID (the voucher read from the database).</summary>
     Public Sub New(ByVal iVouchersID As Integer)
-        MyBase.New()
+        Me.New(iVouchersID, DRADEREL.Voucher.GetVoucher(iVouchersID))
     End Sub
 
     Public Sub New(ByVal iVouchersID As Integer, ByVal inv As DRADEREL.Voucher)
-        MyBase.New()
+        Me.New(iVouchersID, inv, Nothing)
     End Sub
 
     Public Sub New(ByVal iVouchersID As Integer, ByVal inv As DRADEREL.Voucher, ByVal VT As VoucherTypeDetails)
-
         MyBase.New()
-
+        VouchersID = iVouchersID
+        voucher = inv
+        voucherTypeDetail = VT
+        config = GetVoucherPrintOptions()
     End Sub
 
     Private Sub SetTemplateParameters()
@@ -68,10 +67,9 @@ Public Class VoucherPrintFactory
 
     End Sub
 
+    ''' <summary>The voucher's print options (the defaults: narrations printed).</summary>
     Private Function GetVoucherPrintOptions() As VoucherPrintOptions
-
-        Return Nothing
-
+        Return New VoucherPrintOptions With {.VoucherId = VouchersID, .IsNarrations = True}
     End Function
 
 
@@ -102,7 +100,11 @@ Public Class VoucherPrintFactory
         Return DialogResult.None
     End Function
 
+    ''' <summary>Shows the voucher's print preview, from which it can be printed.</summary>
     Public Sub ShowPreviewDialog()
+        Using container As New GridContainerNew(Me)
+            container.Launch()
+        End Using
     End Sub
 
     ''' <summary>

@@ -999,7 +999,9 @@ Public Class frmVoucher
     Private Function PostProcessing(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal AA As AccountingAllocation) As Boolean
     End Function
 
+    ''' <summary>Shows the print preview of the voucher on screen once it is saved.</summary>
     Protected Overrides Sub PreviewVoucher()
+        If IsInEditMode Then Call New VoucherPrintFactory(VouchersID).ShowPreviewDialog()
     End Sub
 
     ''' <summary>

@@ -151,6 +151,42 @@ Public Class VoucherJobsTests
     End Sub
 
     <Fact>
+    Public Sub APrintedVoucherIsPreviewedWithItsLinesAndItsAmountInWords()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Printer Rent')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Printer Cash', 210)")
+        Dim footer As String = Nothing, lines As String = Nothing, shown As Boolean
+        WithMain(Sub(main)
+                     Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Payment")
+                     VoucherEntryTests.Enter(voucher, 1, 3, "Printer Rent")
+                     VoucherEntryTests.Enter(voucher, 1, 8, "1234.50")
+                     VoucherEntryTests.Enter(voucher, 2, 3, "Printer Cash")
+                     VoucherEntryTests.Enter(voucher, 2, 9, "1234.50")
+                     Press(voucher, Keys.Control Or Keys.A)
+                     CType(Field(voucher, "btnPrev"), Button).PerformClick()
+                     Answering(Sub(f)
+                                   Dim page As PrintPreviewControl = CType(Field(f, "PrintPreviewControl1"), PrintPreviewControl)
+                                   shown = page.BackgroundImage IsNot Nothing OrElse page.Document IsNot Nothing
+                                   Dim container As Object = Field(f, "GrdContainer")
+                                   Dim g = Function(name As String) CType(Field(container, name), Syncfusion.Windows.Forms.Grid.GridControl)
+                                   footer = g("gridControl3")(2, 1).Text
+                                   lines = String.Join("|", Enumerable.Range(2, 2).Select(Function(r) g("gridControl2")(r, 1).Text & " " & g("gridControl2")(r, 2).Text & g("gridControl2")(r, 3).Text))
+                                   f.Close()
+                               End Sub, Sub() CType(Field(voucher, "btnPreview"), Button).PerformClick())
+                 End Sub)
+        Assert.True(shown)
+        Assert.Equal("Printer Rent 1,234.50|Printer Cash 1,234.50", lines)
+        Assert.Equal("Amount (in words): Rupees One Thousand Two Hundred and Thirty Four And Fifty Only", footer)
+    End Sub
+
+    <Fact>
+    Public Sub AmountsAreSpelledInThousandsLakhsAndCrores()
+        Dim words As New BELMEVEL.Transaction.Num2Words
+        Assert.Equal("Seventy Five Only", words.Convert(75D))
+        Assert.Equal("Ten Lakh Only", words.Convert(1000000D))
+        Assert.Equal("Two Crore Forty Thousand Five Only", words.Convert(20040005D))
+        Assert.Equal("Rupees Three Hundred And Five Only", words.Convert(300.05D))
+    End Sub
+
+    <Fact>
     Public Sub AnAmountMovesWithItsLinesSideAndALineWithoutAmountIsRefusedWithItsMessage()
         db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Rent J')", "INSERT INTO LEDGER (Name) VALUES ('Owner J')")
         WithMain(Sub(main)

@@ -1302,9 +1302,6 @@ GO
 CREATE VIEW tmpVchType AS SELECT VoucherTypesID AS Type_ID, Name FROM VoucherTypes
 GO
 
--- w14 (012 voucher entry): a voucher's attached files, kept under the voucher's Guid (012 frmAttachments,
--- frmDisplayAttachments): file name, extension, the file's path and a description.
-CREATE TABLE ATTACHMENTS (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, GUID nvarchar(50) NULL, FILENAME nvarchar(255) NULL, EXTENSION nvarchar(20) NULL, SERVERFILENAME nvarchar(1000) NULL, DESCRIPTION nvarchar(255) NULL)
 -- w11 (a new company's own data, issue 11 item 2): the primary account groups and their usual sub-groups, and
 -- the primary voucher types with their kinds.
 -- Account groups ([Group]): GroupID is the group's position index as the code numbers it (013 General1
@@ -1377,4 +1374,13 @@ INSERT INTO VoucherTypes (VoucherTypesID, VoucherTypesAbbr, Name) VALUES
  (20, 'Rev Jrnl', 'Reversing Journal'), (21, 'Sales Order', 'Sales Order'), (22, 'Sales Plan', 'Sales Plan'), (23, 'Stk Jrnl', 'Stock Journal'),
  (24, 'Jrnl', 'TDS Journal'), (25, 'Pymt', 'TDS Payment'), (26, 'Stk Jrnl', 'Manufacturing Journal')
 SET IDENTITY_INSERT VoucherTypes OFF
+GO
+
+-- w14 (012 voucher entry): a voucher's attached files, kept under the voucher's Guid (012 frmAttachments,
+-- frmDisplayAttachments): file name, extension, the file's path and a description.
+CREATE TABLE ATTACHMENTS (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, GUID nvarchar(50) NULL, FILENAME nvarchar(255) NULL, EXTENSION nvarchar(20) NULL, SERVERFILENAME nvarchar(1000) NULL, DESCRIPTION nvarchar(255) NULL)
+GO
+-- The print definitions a voucher prints with (012 GridContainerNew.GetInvoiceParameters): margins and page
+-- width/height in tenths of a millimetre, paper name, orientation, printer; a voucher without one prints on A4.
+CREATE TABLE PrintDefinitionDetails (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, leftmargin int NULL, rightmargin int NULL, topmargin int NULL, bottommargin int NULL, pagesize nvarchar(50) NULL, width int NULL, height int NULL, orientation nvarchar(20) NULL, printer nvarchar(255) NULL)
 GO
