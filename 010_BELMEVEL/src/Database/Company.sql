@@ -1302,6 +1302,197 @@ GO
 CREATE VIEW tmpVchType AS SELECT VoucherTypesID AS Type_ID, Name FROM VoucherTypes
 GO
 
+-- w12 (013 masters M1-M16): the rates-of-exchange screen's currency tables (013 frmRateOfExchange.GetFillSQL:
+-- tblStatutoryCurrency, tblCurrencySymbol, tblCurrencyFormat over tblCurrency, the standard rate its latest
+-- StandardExchangeRate) and its functions: VaryCurr, a currency's change on a date (its buying rate that day
+-- less the standard rate, else the standard rate less its selling rate), VarCurr (the currency is in use that
+-- day) and NZero (no negative rate).
+CREATE VIEW tblStatutoryCurrency AS SELECT Currency_ID AS pkCurID, Currency_ID AS CurrencySymbol, (SELECT TOP 1 s.MultiplyRate FROM StandardExchangeRate s WHERE s.CurrencyID = tblCurrency.Currency_ID ORDER BY s.ExchangeDate DESC) AS Exchange_Rate, CAST(NULL AS datetime) AS [From], CAST(NULL AS datetime) AS Upto FROM tblCurrency
+GO
+CREATE VIEW tblCurrencySymbol AS SELECT Currency_ID AS pkSymbolID, Currency_Name AS Currency_Symbol, sCurrencyName AS Currency_Formal, sCurrencyCode AS ISOCode FROM tblCurrency
+GO
+CREATE VIEW tblCurrencyFormat AS SELECT Currency_ID AS pkFormatID, Currency_ID AS Fk_CurrSymbolID, 0 AS NEGATIVE_CURR_SYM_POS, IsSuffix AS NO_SYM_PRECEDES, 0 AS NO_NEG_SIGN_POS, CAST(',' AS nvarchar(5)) AS THOUSAND_SEPARATOR, DecimalPlaces AS DECIMAL_PLACES FROM tblCurrency
+GO
+CREATE FUNCTION VaryCurr (@CurrencyID int, @Day datetime) RETURNS decimal(18,6) AS
+BEGIN
+    DECLARE @std decimal(18,6), @buy decimal(18,6), @sell decimal(18,6)
+    SELECT @std = ISNULL((SELECT TOP 1 MultiplyRate FROM StandardExchangeRate WHERE CurrencyID = @CurrencyID ORDER BY ExchangeDate DESC), 0)
+    SELECT @buy = (SELECT TOP 1 MultiplyRate FROM BuyingExchangeRate WHERE CurrencyID = @CurrencyID AND DATEDIFF(day, ExchangeDate, @Day) = 0)
+    SELECT @sell = (SELECT TOP 1 MultiplyRate FROM SellingExchangeRate WHERE CurrencyID = @CurrencyID AND DATEDIFF(day, ExchangeDate, @Day) = 0)
+    IF @buy IS NOT NULL RETURN @buy - @std
+    IF @sell IS NOT NULL RETURN @std - @sell
+    RETURN 0
+END
+GO
+CREATE FUNCTION VarCurr (@CurrencyID int, @Day datetime) RETURNS bit AS
+BEGIN
+    RETURN 1
+END
+GO
+CREATE FUNCTION NZero (@Value decimal(18,6)) RETURNS decimal(18,6) AS
+BEGIN
+    IF @Value < 0 RETURN 0
+    RETURN @Value
+END
+GO
+-- w12: the statutory masters' records and rate rows (013 StatutoryMasterRows: a screen's text fields and
+-- its rate grid's columns); service categories are the ledger's service tax categories (ServiceTaxCategory).
+CREATE TABLE NatureOfGoods (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, Section nvarchar(50) NULL, PaymentCode nvarchar(50) NULL)
+GO
+CREATE TABLE NatureOfGoodsRate (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, MasterID int NULL, CollecteeType nvarchar(255) NULL, ApplicableFrom nvarchar(50) NULL, ExemptionLimit nvarchar(50) NULL, Rate nvarchar(50) NULL)
+GO
+CREATE TABLE NatureOfPayments (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, Section nvarchar(50) NULL, PaymentCode nvarchar(50) NULL)
+GO
+CREATE TABLE NatureOfPaymentsRate (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, MasterID int NULL, DeducteeType nvarchar(255) NULL, ApplicableFrom nvarchar(50) NULL, ExemptionLimit nvarchar(50) NULL, Rate nvarchar(50) NULL)
+GO
+ALTER TABLE ServiceTaxCategory ADD Code nvarchar(50) NULL
+GO
+ALTER TABLE ServiceTaxCategory ADD CategoryCode nvarchar(50) NULL
+GO
+ALTER TABLE ServiceTaxCategory ADD AccountingCode nvarchar(50) NULL
+GO
+CREATE TABLE ServiceTaxCategoryRate (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, MasterID int NULL, ApplicableFrom nvarchar(50) NULL, Abatement nvarchar(50) NULL, NotificationNo nvarchar(50) NULL, ServiceTaxRate nvarchar(50) NULL, CessRate nvarchar(50) NULL, SecCessRate nvarchar(50) NULL)
+GO
+CREATE TABLE DeducteeType (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, ResidentialStatus nvarchar(100) NULL, DeducteeStatus nvarchar(100) NULL)
+GO
+CREATE TABLE DeducteeTypeRate (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, MasterID int NULL, ApplicableFrom nvarchar(50) NULL, SurchargeExemptionLimit nvarchar(50) NULL, Surcharge nvarchar(50) NULL, AddlSurchargeCess nvarchar(50) NULL, AddlEducationCess nvarchar(50) NULL)
+GO
+CREATE TABLE FBTAssesseeType (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, ResidentialStatus nvarchar(100) NULL, CollecteeStatus nvarchar(100) NULL)
+GO
+CREATE TABLE FBTAssesseeTypeRate (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, MasterID int NULL, ApplicableFrom nvarchar(50) NULL, RateOfFBT nvarchar(50) NULL, Surcharge nvarchar(50) NULL, AddlSurchargeCess nvarchar(50) NULL, AddlEducationCess nvarchar(50) NULL)
+GO
+CREATE TABLE FBTCategory (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, Section nvarchar(50) NULL, PaymentCode nvarchar(50) NULL)
+GO
+CREATE TABLE FBTCategoryRate (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, MasterID int NULL, AssesseeCategory nvarchar(255) NULL, ApplicableFrom nvarchar(50) NULL, EligiblePercentage nvarchar(50) NULL)
+-- w16 (001 reports R1-R23): the lists the report options dialogs fill (ledgers of a group, or all
+-- with -1; groups).
+CREATE PROCEDURE usp_RCP_DayBook_Get @iGroupID int AS
+SELECT ID, Name FROM LEDGER WHERE @iGroupID = -1 OR ParentID = @iGroupID ORDER BY Name
+GO
+CREATE PROCEDURE usp_RCP_GroupList_Get @ExcludeLedger bit, @bShowNotAvailableGroup bit AS
+SELECT GroupID, Name FROM [Group] ORDER BY Name
+GO
+-- The classes the bank reconciliation by class (frmFormReconcilation) reads its opening bank amount from.
+CREATE VIEW classes AS SELECT CostCentreClassID AS cls_id, Name AS cls_name, CAST(0 AS decimal(18,4)) AS BankAmount FROM CostCentreClass
+GO
+-- The chart of accounts the bank reconciliation's options dialog (DlgCRBankReconcilie) lists ledgers
+-- from: groups (bs_is) and the ledgers under them (bs_is_a_c).
+CREATE VIEW bs_is AS SELECT GroupID AS bsikey, 0 AS unique_key, Name AS groupname FROM [Group]
+GO
+CREATE VIEW bs_is_a_c AS SELECT ID AS bsi_key, 0 AS bsi_unique_key, ParentID AS bsi_group_key, Name AS bsi_name FROM LEDGER
+GO
+-- w10 (010 shell and 004 core): the scheduled tasks and their triggers (004 ScheduledTasks, DSTasks), the
+-- reminders the calendar's appointments make and the main window's timer runs.
+CREATE TABLE Tasks (TaskName nvarchar(255) NOT NULL PRIMARY KEY, ID int NULL, Type int NULL, Comment nvarchar(1000) NULL, AccountInformation nvarchar(255) NULL, ApplicationName nvarchar(255) NULL, Creator nvarchar(255) NULL, Flags nvarchar(255) NULL, IsSystem bit NULL, Parameters varbinary(max) NULL, Priority int NULL, TaskFlags int NULL, WorkingDirectory nvarchar(255) NULL)
+GO
+CREATE TABLE Triggers (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, TaskName nvarchar(255) NOT NULL, Type int NULL, Enabled bit NULL, StartTime datetime NULL, LastTimeShown datetime NULL, BeginDate datetime NULL, EndDate datetime NULL, [Count] int NULL, Days int NULL, DaysInterval int NULL, DaysOfTheWeek int NULL, Flags int NULL, Months int NULL, RandomSecondsInterval int NULL, SecondsDuration float NULL, SecondsInterval float NULL, WeeksInterval int NULL, WhichWeek int NULL)
+GO
+-- w18 (003 payroll): the payroll masters (employees and their class history, categories, departments,
+-- grades, locations, weekly offs, leave and loan types), allowance/deduction heads with their formulas
+-- and slabs, employee loans with their repayments, daily attendance (D_Attendance_Daily, written by
+-- the procedures of 003 Attendance), the payroll settings and periods, and the payroll gallery's
+-- entries (tblRightsMenus: ID the gallery opens, caption, table it counts, event, parent menu).
+CREATE TABLE EmployeeMaster (EmpID int IDENTITY(1,1) NOT NULL PRIMARY KEY, EmployeeID nvarchar(50) NULL, Title nvarchar(20) NULL, FullName nvarchar(255) NULL, CompID int NOT NULL DEFAULT 1, JoinDate datetime NULL, ConfirmDate datetime NULL, RetireDate datetime NULL, LeftDate datetime NULL, BirthDate datetime NULL, Gender int NULL, MaritalStatus int NULL, BloodGroup int NULL, WorkStatus int NULL, Payment int NULL, ModeOfPayment int NULL, CategoryID int NULL, DeptID int NULL, DesignationID int NULL, GradeID int NULL, LocationID int NULL, WeeklyOffID int NULL, HSID int NULL, IsOverTime bit NOT NULL DEFAULT 0, isActive bit NOT NULL DEFAULT 1, Address nvarchar(1000) NULL, PermanentAddress nvarchar(1000) NULL, PhoneNo nvarchar(50) NULL, EMailID nvarchar(255) NULL, NoOfChildren int NULL, BankName nvarchar(255) NULL, Branch nvarchar(255) NULL, AccountNo nvarchar(50) NULL, PANNo nvarchar(50) NULL, PTaxNo nvarchar(50) NULL, ESICNo nvarchar(50) NULL, PFNo nvarchar(50) NULL, PassportNumber nvarchar(50) NULL, CountryOfIssue nvarchar(100) NULL, PassportExpiryDate datetime NULL, VisaNumber nvarchar(50) NULL, VisaExpiryDate datetime NULL, WorkPermitNumber nvarchar(50) NULL, ContractStartDate datetime NULL, ContractExpiryDate datetime NULL, Remark nvarchar(1000) NULL)
+GO
+CREATE TABLE EmployeeClass (EmployeeClassID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(100) NULL, PayCycleID int NULL)
+GO
+CREATE TABLE EmployeeClassDetails (EmployeeClassDetailsID int IDENTITY(1,1) NOT NULL PRIMARY KEY, EmpID int NULL, EmployeeClassID int NULL, ApplyFrom datetime NULL, BasicRate decimal(18,2) NULL)
+GO
+CREATE TABLE EmpCodeChange (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, EmpID int NULL, EmpCode nvarchar(50) NULL, CompID int NULL)
+GO
+CREATE TABLE SittingArrangement (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, EmployeeID nvarchar(50) NULL, [Date] datetime NULL, IsPresent bit NULL, IsHalfDay bit NULL)
+GO
+CREATE TABLE Category (CategoryID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Category nvarchar(100) NULL)
+GO
+CREATE TABLE Department (DeptID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Department nvarchar(100) NULL)
+GO
+CREATE TABLE Grade (GradeID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Grade nvarchar(100) NULL)
+GO
+CREATE TABLE Location (LocationID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Location nvarchar(100) NULL)
+GO
+CREATE TABLE WeeklyOff (WeeklyOffID int IDENTITY(1,1) NOT NULL PRIMARY KEY, DayName nvarchar(100) NULL, Days nvarchar(100) NULL)
+GO
+CREATE TABLE LeaveMaster (LeaveID int IDENTITY(1,1) NOT NULL PRIMARY KEY, LeaveName nvarchar(100) NULL, MinimumLeave decimal(18,2) NULL, MaximumLeave decimal(18,2) NULL)
+GO
+CREATE TABLE LoanMaster (LoanID int IDENTITY(1,1) NOT NULL PRIMARY KEY, LoanName nvarchar(100) NULL)
+GO
+CREATE TABLE PaymentHeads (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(100) NULL, Abbreviation nvarchar(50) NULL, PrintName nvarchar(100) NULL, HeadType int NOT NULL DEFAULT 0, IsBlocked bit NOT NULL DEFAULT 0, PrintInPaySlip bit NOT NULL DEFAULT 1, Taxable bit NOT NULL DEFAULT 0, Tax decimal(18,2) NULL, TaxSign int NULL, AffectsESIC bit NOT NULL DEFAULT 0, AffectsPF bit NOT NULL DEFAULT 0, UseForGratuity bit NOT NULL DEFAULT 0)
+GO
+CREATE TABLE PaymentHeadFormula (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, PaymentHeadID int NOT NULL, IsBlock bit NOT NULL DEFAULT 0, FormulaStartDate datetime NULL, FormulaEndDate datetime NULL, ApplyToAll bit NOT NULL DEFAULT 1, LocationID int NULL, CategoryID int NULL, DeptID int NULL, DesignationID int NULL, GradeID int NULL, MinAmount decimal(18,2) NULL, MaxAmount decimal(18,2) NULL, RoundOff int NULL, AttendBased bit NOT NULL DEFAULT 0, FormulaType int NOT NULL DEFAULT 0, FixAmount decimal(18,2) NULL, IsPerDay bit NOT NULL DEFAULT 0, [Percent] decimal(18,4) NULL, AllowBasedOn nvarchar(255) NULL, BasicType nvarchar(50) NULL, SlabBasedOn nvarchar(255) NULL, ValueType int NULL, SlabElseAmt decimal(18,2) NULL)
+GO
+CREATE TABLE PaymentHeadSlabDetails (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, FormulaID int NOT NULL, StartAmount decimal(18,2) NULL, EndAmount decimal(18,2) NULL, Value decimal(18,2) NULL)
+GO
+CREATE TABLE EmployeeLoan (EmployeeLoanID int IDENTITY(1,1) NOT NULL PRIMARY KEY, EmployeeID int NULL, LoanID int NULL, LoanAmount decimal(18,2) NULL, NoOfInstallment int NULL, InterestRate decimal(18,4) NULL, ApplicationDate datetime NULL, SanctionDate datetime NULL, MaxCarryForwardAmount decimal(18,2) NULL, TotalAmount decimal(18,2) NULL)
+GO
+CREATE TABLE LoanRepaymentTbl (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, EmployeeLoanID int NOT NULL, InstallmentNo int NULL, RepayDate datetime NULL, Principal decimal(18,2) NULL, Interest decimal(18,2) NULL, Amount decimal(18,2) NULL, IsPaid bit NOT NULL DEFAULT 0)
+GO
+CREATE VIEW tblLoanRegister_T AS SELECT EmployeeLoanID AS LoanNo, EmployeeID AS EmpID FROM EmployeeLoan
+GO
+CREATE TABLE D_Attendance_Daily (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Dated datetime NULL, EMP_ID int NULL, RESULT decimal(18,2) NULL, LEAVE_ID int NULL, LateMark bit NULL, MARK nvarchar(10) NULL, OTHRS decimal(18,2) NULL, SLIP_HRS decimal(18,2) NULL, IS_LOCKED bit NULL, IS_PRODUCTION bit NULL, UnitId int NULL, ClassGroupDetails_Id int NULL, Midnight bit NULL)
+GO
+CREATE TABLE D_Attendance_Details (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, ParentID int NULL, D_Attendance_DailyID int NULL, MARK nvarchar(10) NULL, InTime datetime NULL, OutTime datetime NULL, IS_LOCKED bit NULL)
+GO
+CREATE VIEW AttendanceView AS SELECT EMP_ID AS EmpID, Dated, MARK, RESULT FROM D_Attendance_Daily
+GO
+-- A day's mark of an employee replaces the one stored for that day.
+CREATE PROCEDURE gen_ins_D_AttendanceDaily
+    @Dated datetime, @EMP_ID int, @RESULT decimal(18,2), @LEAVE_ID int, @LateMark bit, @MARK nvarchar(10),
+    @OTHRS decimal(18,2), @SLIP_HRS decimal(18,2), @IS_LOCKED bit, @IS_PRODUCTION bit, @UnitId int, @ClassGroupDetails_Id int
+AS
+BEGIN
+    DELETE FROM D_Attendance_Daily WHERE EMP_ID = @EMP_ID AND Dated = @Dated
+    INSERT INTO D_Attendance_Daily (Dated, EMP_ID, RESULT, LEAVE_ID, LateMark, MARK, OTHRS, SLIP_HRS, IS_LOCKED, IS_PRODUCTION, UnitId, ClassGroupDetails_Id)
+    VALUES (@Dated, @EMP_ID, @RESULT, @LEAVE_ID, @LateMark, @MARK, @OTHRS, @SLIP_HRS, @IS_LOCKED, @IS_PRODUCTION, @UnitId, @ClassGroupDetails_Id)
+END
+GO
+CREATE PROCEDURE gen_upd_D_AttendanceDaily
+    @Dated datetime, @EMP_ID int, @RESULT decimal(18,2), @LEAVE_ID int, @LateMark bit, @MARK nvarchar(10),
+    @OTHRS decimal(18,2), @SLIP_HRS decimal(18,2), @IS_LOCKED bit, @IS_PRODUCTION bit, @UnitId int, @ClassGroupDetails_Id int
+AS
+BEGIN
+    UPDATE D_Attendance_Daily SET RESULT = @RESULT, LEAVE_ID = @LEAVE_ID, LateMark = @LateMark, MARK = @MARK, OTHRS = @OTHRS, SLIP_HRS = @SLIP_HRS,
+        IS_LOCKED = @IS_LOCKED, IS_PRODUCTION = @IS_PRODUCTION, UnitId = @UnitId, ClassGroupDetails_Id = @ClassGroupDetails_Id
+    WHERE EMP_ID = @EMP_ID AND Dated = @Dated
+END
+GO
+CREATE TABLE tblPayrollFeatures (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, fldCompanyName nvarchar(255) NULL, fldDoPF nvarchar(10) NULL, fldTimeStart nvarchar(50) NULL, fldTimeFormat nvarchar(50) NULL, fldCreatedBy nvarchar(100) NULL, fldCreatedDate datetime NULL, fldModifiedBy nvarchar(100) NULL, fldModifiedDate datetime NULL)
+GO
+CREATE TABLE tbl_payroll_payrollPeriod (periodId int IDENTITY(1,1) NOT NULL PRIMARY KEY, PeriodStartDate datetime NULL, PeriodEndDate datetime NULL, finalised bit NOT NULL DEFAULT 0)
+GO
+INSERT INTO tblRightsMenus (fldID, fldText, fldFeature, fldEvent, fldParentMenu) VALUES
+('mnuPayrollMasters', 'Masters', '', 'frmPayrollFeatures', 'mnuPayroll'),
+('{A2E3F974-D653-4086-9476-6DF9DC766EC5}', 'Monthly Attendance', 'D_Attendance_Daily', 'frmPayrollFeatures', 'mnuPayroll'),
+('{0284e65e-a19a-4329-82a0-ca7eccebf0a5}', 'Date-wise Attendance', '', 'frmPayrollFeatures', 'mnuPayroll'),
+('{0a2848bc-49f9-4c5c-8d1f-6df69637ed56}', 'Employee-wise Attendance', '', 'frmPayrollFeatures', 'mnuPayroll'),
+('{e99c7cad-7018-4ab5-a52b-149e42a01577}', 'Production Units Register', '', 'frmPayrollFeatures', 'mnuPayroll'),
+('FRMIMPORTFROMEXCEL', 'Import Attendance from Excel', '', 'frmPayrollFeatures', 'mnuPayroll'),
+('FRMLEGENDS', 'Attendance Legends', '', 'frmPayrollFeatures', 'mnuPayroll'),
+('FRMLISTOFEMPLOYEES', 'List of Employees', 'EmployeeMaster', 'frmPayrollFeatures', 'mnuPayroll'),
+('FRMPAYMENTSTATUS', 'Payment Type', '', 'frmPayrollFeatures', 'mnuPayroll'),
+('FRMPAYROLLFEATURES', 'Payroll Settings', '', 'frmPayrollFeatures', 'mnuPayroll'),
+('{db227f79-3861-427d-9927-2be8faa62fd7}', 'Pay Sheet', '', 'frmPayrollFeatures', 'mnuPayroll'),
+('{e844d4cf-dc21-414f-a01d-91ee758629c9}', 'Loan Repayment Statement', 'LoanRepaymentTbl', 'frmPayrollFeatures', 'mnuPayroll'),
+('{f4f81f37-827c-4c69-a756-49b706333bd8}', 'Visa Expiry', '', 'frmPayrollFeatures', 'mnuPayroll'),
+('{56c37cdb-ff9b-4163-bf0a-2085dc89725f}', 'Master Lists', '', 'frmPayrollFeatures', 'mnuPayroll'),
+('mnuPayrollSetup', 'Pay Slips', '', 'frmPayrollFeatures', 'mnuPayroll'),
+('{50F9204E-5D85-475c-B975-D7E391BDF64C}', 'Employee', 'EmployeeMaster', 'frmPayrollMasters', 'mnuPayrollMasters'),
+('{d6200706-3af5-43f6-9c6f-963a14e2604a}', 'Designation', 'Designation', 'frmPayrollMasters', 'mnuPayrollMasters'),
+('{f1b8d561-105f-4fff-b09b-ff63d6c03bc9}', 'Category', 'Category', 'frmPayrollMasters', 'mnuPayrollMasters'),
+('{6083B6E8-EBD5-41ad-AA28-F068AF769C64}', 'Allowances', '', 'frmPayrollMasters', 'mnuPayrollMasters'),
+('{D5A31BB2-177E-4f6d-BA27-297A6086B9AE}', 'Deductions', '', 'frmPayrollMasters', 'mnuPayrollMasters'),
+('{7D536733-5EBB-439e-884E-764329542A7B}', 'Allowance Formulas', 'PaymentHeadFormula', 'frmPayrollMasters', 'mnuPayrollMasters'),
+('{1C366E83-B0BD-4830-B023-4466156B8CB0}', 'Deduction Formulas', '', 'frmPayrollMasters', 'mnuPayrollMasters'),
+('FRMLEAVE', 'Leave Types', 'LeaveMaster', 'frmPayrollMasters', 'mnuPayrollMasters'),
+('FRMLOANMASTER', 'Loan Types', 'LoanMaster', 'frmPayrollMasters', 'mnuPayrollMasters'),
+('FRMLOCATIONMASTER', 'Location', 'Location', 'frmPayrollMasters', 'mnuPayrollMasters'),
+('FRMEMPLOAN', 'Employee Loan', 'EmployeeLoan', 'frmPayrollMasters', 'mnuPayrollMasters'),
+('{65B9CC8B-DF5C-4006-8635-C0788AC03C2F}', 'Weekly Off', 'WeeklyOff', 'frmPayrollMasters', 'mnuPayrollMasters'),
+('{ec557fff-ef57-4461-a20f-1fde26e61b8a}', 'Holiday Calendar', 'HolidayMaster', 'frmPayrollMasters', 'mnuPayrollMasters'),
+('{9036BEF8-C366-4fa9-8BCF-25B64394DCBB}', 'Pay Slip', '', 'frmPaySlip', 'mnuPayrollSetup')
+-- w14 (012 voucher entry): a voucher's attached files, kept under the voucher's Guid (012 frmAttachments,
+-- frmDisplayAttachments): file name, extension, the file's path and a description.
+CREATE TABLE ATTACHMENTS (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, GUID nvarchar(50) NULL, FILENAME nvarchar(255) NULL, EXTENSION nvarchar(20) NULL, SERVERFILENAME nvarchar(1000) NULL, DESCRIPTION nvarchar(255) NULL)
+GO
 -- w11 (a new company's own data, issue 11 item 2): the primary account groups and their usual sub-groups, and
 -- the primary voucher types with their kinds.
 -- Account groups ([Group]): GroupID is the group's position index as the code numbers it (013 General1
@@ -1374,6 +1565,43 @@ INSERT INTO VoucherTypes (VoucherTypesID, VoucherTypesAbbr, Name) VALUES
  (20, 'Rev Jrnl', 'Reversing Journal'), (21, 'Sales Order', 'Sales Order'), (22, 'Sales Plan', 'Sales Plan'), (23, 'Stk Jrnl', 'Stock Journal'),
  (24, 'Jrnl', 'TDS Journal'), (25, 'Pymt', 'TDS Payment'), (26, 'Stk Jrnl', 'Manufacturing Journal')
 SET IDENTITY_INSERT VoucherTypes OFF
+-- w16 (001 reports R1-R23): the lists the report options dialogs fill (ledgers of a group, or all
+-- with -1; groups).
+CREATE PROCEDURE usp_RCP_DayBook_Get @iGroupID int AS
+SELECT ID, Name FROM LEDGER WHERE @iGroupID = -1 OR ParentID = @iGroupID ORDER BY Name
+GO
+CREATE PROCEDURE usp_RCP_GroupList_Get @ExcludeLedger bit, @bShowNotAvailableGroup bit AS
+SELECT GroupID, Name FROM [Group] ORDER BY Name
+GO
+-- w17 (001 reports R24-R46): the stock lines of live vouchers as the inventory, order and statutory
+-- reports read them: each item line (InventoryAllocation) with its voucher, voucher type and kind
+-- (VoucherType.TypeOfVoucher), stock item, godown (its first batch line), and Direction: 1 goods in
+-- (its ledger line is a debit: purchase, credit note, receipt note, rejections in), -1 goods out
+-- (a credit: sales, debit note, delivery note, rejections out), 0 for kinds that move no stock
+-- (orders, quotations, indents, plans, memos); OrderNo is the order an invoice names (InvoiceOrderList).
+CREATE VIEW StockVoucherLines AS
+SELECT i.InventoryAllocationID AS LineID, v.VouchersID, v.VoucherNumber, v.VoucherDate, v.VoucherTypesID, t.Name AS VoucherTypeName,
+ t.TypeOfVoucher AS Kind, v.PartyLedgerID, v.PartyName, v.Narration, i.LedgerID, i.StockItemsID, s.Name AS ItemName, i.Quantity, i.Rate, i.Amount,
+ CASE WHEN t.TypeOfVoucher IN (5, 7, 8, 12, 13, 14, 21, 22) THEN 0
+  WHEN (SELECT MAX(CAST(a.DeemedPositive AS int)) FROM AccountingAllocations a WHERE a.VouchersID = v.VouchersID AND a.LedgerID = i.LedgerID) = 1 THEN 1 ELSE -1 END AS Direction,
+ (SELECT MIN(b.GodownName) FROM BatchAllocations b WHERE b.VouchersID = v.VouchersID AND b.LedgerID = i.LedgerID AND b.InventoryID = i.ID) AS GodownName,
+ (SELECT MIN(o.PurchaseOrderNo) FROM InvoiceOrderList o WHERE o.VouchersID = v.VouchersID) AS OrderNo
+FROM InventoryAllocation i INNER JOIN Vouchers v ON v.VouchersID = i.VouchersID
+LEFT JOIN VoucherType t ON t.VoucherType_Id = v.VoucherTypesID LEFT JOIN tblStockItem s ON s.ID = i.StockItemsID
+WHERE v.IsCancelled = 0 AND v.IsOptional = 0
+-- w19s (011 smart lists, restore, pivots; 008 charts): the ledger list's [Name Of Ledger] is the
+-- ledger's Name (the masters and the bridge write Name); the rows deleted from
+-- the smart lists, kept for Restore Deleted Data (table, row as XML; Export = 1 until restored).
+ALTER TABLE LEDGER DROP COLUMN [Name Of Ledger]
+GO
+ALTER TABLE LEDGER ADD [Name Of Ledger] AS CAST(Name AS nvarchar(255))
+GO
+CREATE TABLE TRestoreMasterData (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, WindowID nvarchar(50) NOT NULL, TableName nvarchar(128) NOT NULL, Description nvarchar(255) NULL, RowData nvarchar(max) NULL, Export bit NOT NULL DEFAULT 1)
+GO
+-- The sales pivots (011 Sales by Category, Sales by Customer, ...): the item lines of the
+-- vouchers (InventoryAllocation) with their item, party, date and voucher type (VoucherTypes as
+-- the bridge writes them, else the company's VoucherType list).
+CREATE VIEW vw_BELMEVEL_SalesReportDatewise AS SELECT si.Name AS Stock_Item_Name, CAST(NULL AS nvarchar(255)) AS Stock_Group_Name, v.VoucherDate AS [Date], i.Quantity AS Quantity_Billed, i.Amount, i.Rate, MONTH(v.VoucherDate) AS [Month], YEAR(v.VoucherDate) AS [Year], l.Name AS Ledger_Name, v.VoucherNumber AS Voucher_No, COALESCE(t.Name, vt.Name) AS Voucher_Type_Name FROM InventoryAllocation i JOIN Vouchers v ON v.VouchersID = i.VouchersID LEFT JOIN VoucherTypes t ON t.VoucherTypesID = v.VoucherTypesID LEFT JOIN VoucherType vt ON vt.VoucherType_Id = v.VoucherTypesID LEFT JOIN tblStockItem si ON si.ID = i.StockItemsID LEFT JOIN LEDGER l ON l.ID = v.PartyLedgerID
 GO
 
 -- w14 (012 voucher entry): a voucher's attached files, kept under the voucher's Guid (012 frmAttachments,

@@ -108,6 +108,8 @@ Partial Public Class MDIMain
     ''' Tasks added are Messages, Email, BackUp etc.
     ''' </remarks>
     Friend Sub LoadScheduledTasks()
+        AddHandler BELMEVEL.Events.ShowReminder, AddressOf HandleReminder
+        AddHandler BELMEVEL.Events.BackUp, AddressOf HandleBackUp
         With Me.tmr
             .Interval = 60000
             .Enabled = True
@@ -264,6 +266,7 @@ Partial Public Class MDIMain
         VouchersGallery
         Help
         Search
+        Customize
     End Enum
 
     Private Sub MDIMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
@@ -281,6 +284,8 @@ Partial Public Class MDIMain
                     e.Cancel = True
                 Else
                     e.Cancel = Not BELMEVELMessageBox.Show(cregisteruserSave, CCaptionConfirm, jkmessageboxbuttons.YesNo, jkMessageBoxIcon.Question)
+                    'The company closes only once the user has said Yes
+                    If Not e.Cancel AndAlso Me Is DefInstance Then BackupData(e)
                 End If
             End If
         Catch ex As Exception
@@ -345,6 +350,9 @@ Partial Public Class MDIMain
                 mPer = enumPermission.Granted
             End If
             BELMEVEL.UI.Resources.IsHomePageBlocked = False
+            ' The side bar holds the help task pane.
+            bbiTaskPaneHelp.Checked = True
+            WinForm.OpenHelpTaskPane(True)
             LoadImagesForControls()
             LoadCustomizations()
             InitBottomBar()
@@ -377,6 +385,10 @@ Partial Public Class MDIMain
         'Alt T
         kb = New HotKey(Keys.T, True, False, False, True)
         kb.Tag = Accelerators.VouchersGallery
+        Me.RegisterHotKey(kb)
+        'F12: the active report's options dialog
+        kb = New HotKey(Keys.F12, False, False, False, True)
+        kb.Tag = Accelerators.Customize
         Me.RegisterHotKey(kb)
     End Sub
 
@@ -445,9 +457,7 @@ Partial Public Class MDIMain
     End Sub
     Private Sub MDIMain_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
-        If Me Is DefInstance Then
-            BackupData(e)
-        Else
+        If Me IsNot DefInstance Then
             Dim r As Boolean = BELMEVELMessageBox.Show(CWarnConfirmExit, CCaptionWarning, jkmessageboxbuttons.YesNo, jkMessageBoxIcon.Question)
             e.Cancel = r = False
         End If
@@ -455,6 +465,11 @@ Partial Public Class MDIMain
 
     Private Sub BackupData(ByVal e As System.ComponentModel.CancelEventArgs)
         Try
+            If e Is Nothing Then
+                'Automatic backup: the company stays open
+                WindowFactory.BackupCompany()
+                Exit Sub
+            End If
             'Closing the Database
             Call BELMEVELLib_Tasks.FinalizingDb()
         Catch ex As Exception
@@ -529,12 +544,17 @@ Partial Public Class MDIMain
         Return False
     End Function
 
+    ''' <summary>A backup task's time has come (raised on the task thread): the company is backed up.</summary>
     Private Sub HandleBackUp(ByVal sender As BELMEVEL.Task)
+        BeginInvoke(New MethodInvoker(Sub() BackupData(Nothing)))
     End Sub
 
     Private Sub HandleEmails(ByVal sender As BELMEVEL.Task)
     End Sub
+    ''' <summary>A reminder's time has come (raised on the task thread): it is shown over the main window.</summary>
     Private Sub HandleReminder(ByVal sender As BELMEVEL.Task, ByVal Trigger As BELMEVEL.DSTasks.TriggersRow)
+        Dim text As String = sender.Row.TaskName & If(sender.Row.IsCommentNull, "", vbCrLf & sender.Row.Comment)
+        BeginInvoke(New MethodInvoker(Sub() MessageBox.Show(Me, text, "Reminder", MessageBoxButtons.OK, MessageBoxIcon.Information)))
     End Sub
 
     Private Sub HandleNotify(ByVal sender As BELMEVEL.Task, ByVal Trigger As BELMEVEL.DSTasks.TriggersRow)
@@ -633,9 +653,17 @@ eh:
         'File->Exit
         Close()
     End Sub
+    ''' <summary>File > New: the company closes and the setup assistant makes a new one, which then opens.</summary>
     Private Sub mnuNew_Click(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiNew.ItemClick
+        StartUpWizard.NextScreen = New ScreenItem With {.Handler = "frmNMTaskWiz", .Type = GetType(frmNMTaskWiz)}
+        Close()
+        If Not IsDisposed Then StartUpWizard.NextScreen = Nothing
     End Sub
+    ''' <summary>File > Open: the company closes and the start screen opens another.</summary>
     Private Sub mnuOpen_Click(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiOpen.ItemClick
+        StartUpWizard.NextScreen = New ScreenItem With {.Handler = "frmPickATask", .Type = GetType(frmPickATask)}
+        Close()
+        If Not IsDisposed Then StartUpWizard.NextScreen = Nothing
     End Sub
     Private Sub mnuClose_Click(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiClose.ItemClick
         If Not Me.ActiveMdiChild Is Nothing Then CType(Me.ActiveMdiChild, Form).Close()
@@ -655,6 +683,8 @@ eh:
         Select Case accl
             Case Accelerators.Home
                 ShowHomePage(sender, New System.EventArgs)
+            Case Accelerators.Customize
+                If TypeOf ActiveMdiChild Is ICustomizable Then CType(ActiveMdiChild, ICustomizable).ShowCustomize(eTabIndex.DISPLAY)
             Case Else
                 ProcessNavigateCommand(accl)
         End Select
@@ -662,10 +692,20 @@ eh:
 
 #End Region
 
+    ''' <summary>The report grids the main window's grid commands (customize, print, export) act on, as the reports register them.</summary>
+    Friend ReadOnly CustomizableGrids As New List(Of Control)
+
+    ''' <summary>A report registers its grid with the main window's grid commands.</summary>
+    Public Sub AddDataGridCustomization(ByVal grid As Control)
+        If Not CustomizableGrids.Contains(grid) Then CustomizableGrids.Add(grid)
+    End Sub
+
 #Region "Form Closed"
     Private Sub MDIMain_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
         On Error GoTo eh
-
+        RemoveHandler BELMEVEL.Events.ShowReminder, AddressOf HandleReminder
+        RemoveHandler BELMEVEL.Events.BackUp, AddressOf HandleBackUp
+        Call ShutdownVS()
         Exit Sub
 eh:
         Call DisplayException(Err)
@@ -694,8 +734,9 @@ eh:
     Private Sub mnuTaskPane_Activate(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiTaskPane.ItemClick
         If Me.bbiTaskPane.Enabled Then ToggleTaskPane(True)
     End Sub
+    ''' <summary>Shows the side bar with its task pane while View > Task Pane is checked.</summary>
     Friend Sub ToggleTaskPane(ByVal show As Boolean)
-
+        ControlBar1.Visible = show AndAlso bbiTaskPane.Checked
     End Sub
     Private Sub MenuItem3_BeforePopup(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
 
@@ -729,6 +770,7 @@ eh:
 
     Private Sub BELMEVELApplication_OnAboutForm(ByVal source As Object, ByVal e As System.EventArgs)
         If Application.OpenForms.Item(CForm_ProductInfoForm) Is Nothing Then
+            WindowFactory.ShowAboutBox()
         Else
             Application.OpenForms.Item(CForm_ProductInfoForm).Activate()
         End If
@@ -757,10 +799,39 @@ eh:
     Private Sub bsiDataSync_Popup(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub bbiServerMode_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    ''' <summary>
+    ''' Server mode: the data-sync service registers the open company (its UID and database
+    ''' version) as open on this machine, for the clients to find.
+    ''' </summary>
+    Private Sub bbiServerMode_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiServerMode.ItemClick
+        Dim company As ICompanyAccount = BELMEVELInstance.Company
+        Try
+            Using service As New BELMEVEL.DataSync.BELMEVELLorvetiaWebService.Service
+                Dim ip As String = Landevel.IPs.GetMyIPs().First(Function(a) a.AddressType <> Landevel.IPAddressType.IPv6).ToString()
+                MessageBox.Show(service.RegisterCompanyOnServer(ip, company.Features.UID, company.DatabaseVersion) & ": " & company.Features.Name & " (" & ip & ")", "Server Mode", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End Using
+        Catch ex As Exception
+            DisplayException(ex)
+        End Try
     End Sub
 
-    Private Sub bbiClientMode_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    ''' <summary>
+    ''' Client mode: asks the data-sync service whether the open company is open on a server, and
+    ''' on which.
+    ''' </summary>
+    Private Sub bbiClientMode_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiClientMode.ItemClick
+        Dim company As ICompanyAccount = BELMEVELInstance.Company
+        Try
+            Using service As New BELMEVEL.DataSync.BELMEVELLorvetiaWebService.Service
+                If service.IsCompanyOpenOnServer(company.Features.UID, company.DatabaseVersion) Then
+                    MessageBox.Show(company.Features.Name & " is open on the server " & service.GetIPAddressOfServerHavingSpecifiedCompanyOpen(company.Features.UID, company.DatabaseVersion) & ".", "Client Mode", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Else
+                    MessageBox.Show(company.Features.Name & " is not open on any server.", "Client Mode", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                End If
+            End Using
+        Catch ex As Exception
+            DisplayException(ex)
+        End Try
     End Sub
 
     Private Sub bbiCompactRepair_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
@@ -784,6 +855,7 @@ eh:
     End Sub
 
     Private Sub bbiCompanySettings_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiCompanySettings.ItemClick
+        WindowFactory.ShowSetupAssistant(True)
     End Sub
 
     Private Sub bbiClientSettings_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiClientSettings.ItemClick
@@ -835,21 +907,23 @@ eh:
 
     End Sub
 
+    ''' <summary>True when automatic backup is on and its interval (days) has passed since the last backup.</summary>
     Private Function HasToAutoBackup() As Boolean
-        HasToAutoBackup = False
+        Dim settings As New BackupSettings
+        HasToAutoBackup = settings.AutoBackup AndAlso Now >= settings.LastBackupDate.AddDays(settings.BackupInterval)
     End Function
 
-    Private Sub BCIMaster_CheckedChanged(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BCIMaster_CheckedChanged(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bciMaster.ItemClick
         BELMEVEL.UI.MasterForm.DefInstance.ShowMultipleWindow = Me.bciMaster.Checked
 
     End Sub
 
-    Private Sub bciTransactions_CheckedChanged(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub bciTransactions_CheckedChanged(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bciTransactions.ItemClick
         BELMEVEL.UI.TransactionForm.DefInstance.ShowMultipleWindow = Me.bciTransactions.Checked
 
     End Sub
 
-    Private Sub bciReports_CheckedChanged(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub bciReports_CheckedChanged(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bciReports.ItemClick
         ReportForm.DefInstance.ShowMultipleWindow = Me.bciReports.Checked
     End Sub
 #End Region
@@ -939,7 +1013,7 @@ eh:
         bsiHelp.LinksPersistInfo.Clear()
         bsiHelp.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiHelpContents, False), L(bbiContactUs, True), L(bbiCheckForUpdates, False), L(bbiDetectAndRepair, False), L(bbiAbout, True)})
         bsiDataSync.LinksPersistInfo.Clear()
-        bsiDataSync.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiOfflineSync, False)})
+        bsiDataSync.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiServerMode, False), L(bbiClientMode, False), L(bbiOfflineSync, True)})
         bsiLicensing.LinksPersistInfo.Clear()
         bsiLicensing.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiChangeRegistration, False), L(bbiActivate, False), L(bbiLicenseBackup, False), L(bbiLicenseRestore, False), L(bbiModifyCompanyKey, False)})
     End Sub
@@ -1008,12 +1082,14 @@ eh:
         WindowFactory.ShowSecutiryProfiles()
     End Sub
 
-    ''' <summary>Shows the help window with that caption beside the screens.</summary>
-    Private Sub ShowHelp(ByVal caption As String)
+    ''' <summary>Shows the help window on the topic of that title (the first topic when none has it).</summary>
+    Friend Sub ShowHelp(ByVal caption As String)
         Dim hf As HelpForm = CType(IsFormOpen(GetType(HelpForm), True), HelpForm)
         If hf Is Nothing Then
             hf = New HelpForm(caption) With {.MdiParent = Me}
             hf.Show()
+        Else
+            hf.ShowTopic(caption)
         End If
     End Sub
 
@@ -1093,9 +1169,30 @@ eh:
         OpenAURLInBrowser(MContactUsPage)
     End Sub
 
-    ''' <summary>Lists the installed report plug-ins.</summary>
+    ''' <summary>The menu of the installed report plug-ins.</summary>
+    Private ReadOnly mnuPluginReports As New ContextMenuStrip
+
+    ''' <summary>Lists the installed report plug-ins in a menu; the one chosen opens its report window.</summary>
     Private Sub mnuPlugins_Click(ByVal sender As Object, ByVal e As EventArgs)
-        MessageBox.Show("No report plug-ins are installed.", CCaptionTPlusPlus, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        If BELMEVELPlugins.CustomReports.Count = 0 Then
+            MessageBox.Show("No report plug-ins are installed.", CCaptionTPlusPlus, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+        mnuPluginReports.Items.Clear()
+        For Each cr As BELMEVELPlugins.CustomReport In BELMEVELPlugins.CustomReports
+            Dim plugin As BELMEVELPlugins.CustomReport = cr
+            mnuPluginReports.Items.Add(New ToolStripMenuItem(cr.Name, Nothing, Sub() ShowPluginReport(plugin)) With {.ToolTipText = cr.Description})
+        Next
+        mnuPluginReports.Show(Cursor.Position)
+    End Sub
+
+    ''' <summary>Opens the plug-in's report window in the main window once its options are set.</summary>
+    Private Sub ShowPluginReport(ByVal cr As BELMEVELPlugins.CustomReport)
+        Dim report As BELMEVEL.Reports.ICustomReport = BELMEVELPlugins.LoadReport(cr)
+        If Not report.SetOptionsBeforeDisplay() Then Exit Sub
+        Dim f As Form = report.GetReportWindow()
+        f.MdiParent = Me
+        f.Show()
     End Sub
 
     ''' <summary>Stops the main window's timers before it goes.</summary>
