@@ -1364,6 +1364,7 @@ GO
 CREATE TABLE FBTCategory (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, Section nvarchar(50) NULL, PaymentCode nvarchar(50) NULL)
 GO
 CREATE TABLE FBTCategoryRate (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, MasterID int NULL, AssesseeCategory nvarchar(255) NULL, ApplicableFrom nvarchar(50) NULL, EligiblePercentage nvarchar(50) NULL)
+GO
 -- w16 (001 reports R1-R23): the lists the report options dialogs fill (ledgers of a group, or all
 -- with -1; groups).
 CREATE PROCEDURE usp_RCP_DayBook_Get @iGroupID int AS
@@ -1489,6 +1490,7 @@ INSERT INTO tblRightsMenus (fldID, fldText, fldFeature, fldEvent, fldParentMenu)
 ('{65B9CC8B-DF5C-4006-8635-C0788AC03C2F}', 'Weekly Off', 'WeeklyOff', 'frmPayrollMasters', 'mnuPayrollMasters'),
 ('{ec557fff-ef57-4461-a20f-1fde26e61b8a}', 'Holiday Calendar', 'HolidayMaster', 'frmPayrollMasters', 'mnuPayrollMasters'),
 ('{9036BEF8-C366-4fa9-8BCF-25B64394DCBB}', 'Pay Slip', '', 'frmPaySlip', 'mnuPayrollSetup')
+GO
 -- w14 (012 voucher entry): a voucher's attached files, kept under the voucher's Guid (012 frmAttachments,
 -- frmDisplayAttachments): file name, extension, the file's path and a description.
 CREATE TABLE ATTACHMENTS (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, GUID nvarchar(50) NULL, FILENAME nvarchar(255) NULL, EXTENSION nvarchar(20) NULL, SERVERFILENAME nvarchar(1000) NULL, DESCRIPTION nvarchar(255) NULL)
@@ -1565,13 +1567,6 @@ INSERT INTO VoucherTypes (VoucherTypesID, VoucherTypesAbbr, Name) VALUES
  (20, 'Rev Jrnl', 'Reversing Journal'), (21, 'Sales Order', 'Sales Order'), (22, 'Sales Plan', 'Sales Plan'), (23, 'Stk Jrnl', 'Stock Journal'),
  (24, 'Jrnl', 'TDS Journal'), (25, 'Pymt', 'TDS Payment'), (26, 'Stk Jrnl', 'Manufacturing Journal')
 SET IDENTITY_INSERT VoucherTypes OFF
--- w16 (001 reports R1-R23): the lists the report options dialogs fill (ledgers of a group, or all
--- with -1; groups).
-CREATE PROCEDURE usp_RCP_DayBook_Get @iGroupID int AS
-SELECT ID, Name FROM LEDGER WHERE @iGroupID = -1 OR ParentID = @iGroupID ORDER BY Name
-GO
-CREATE PROCEDURE usp_RCP_GroupList_Get @ExcludeLedger bit, @bShowNotAvailableGroup bit AS
-SELECT GroupID, Name FROM [Group] ORDER BY Name
 GO
 -- w17 (001 reports R24-R46): the stock lines of live vouchers as the inventory, order and statutory
 -- reports read them: each item line (InventoryAllocation) with its voucher, voucher type and kind
@@ -1589,6 +1584,7 @@ SELECT i.InventoryAllocationID AS LineID, v.VouchersID, v.VoucherNumber, v.Vouch
 FROM InventoryAllocation i INNER JOIN Vouchers v ON v.VouchersID = i.VouchersID
 LEFT JOIN VoucherType t ON t.VoucherType_Id = v.VoucherTypesID LEFT JOIN tblStockItem s ON s.ID = i.StockItemsID
 WHERE v.IsCancelled = 0 AND v.IsOptional = 0
+GO
 -- w19s (011 smart lists, restore, pivots; 008 charts): the ledger list's [Name Of Ledger] is the
 -- ledger's Name (the masters and the bridge write Name); the rows deleted from
 -- the smart lists, kept for Restore Deleted Data (table, row as XML; Export = 1 until restored).
@@ -1604,11 +1600,7 @@ GO
 CREATE VIEW vw_BELMEVEL_SalesReportDatewise AS SELECT si.Name AS Stock_Item_Name, CAST(NULL AS nvarchar(255)) AS Stock_Group_Name, v.VoucherDate AS [Date], i.Quantity AS Quantity_Billed, i.Amount, i.Rate, MONTH(v.VoucherDate) AS [Month], YEAR(v.VoucherDate) AS [Year], l.Name AS Ledger_Name, v.VoucherNumber AS Voucher_No, COALESCE(t.Name, vt.Name) AS Voucher_Type_Name FROM InventoryAllocation i JOIN Vouchers v ON v.VouchersID = i.VouchersID LEFT JOIN VoucherTypes t ON t.VoucherTypesID = v.VoucherTypesID LEFT JOIN VoucherType vt ON vt.VoucherType_Id = v.VoucherTypesID LEFT JOIN tblStockItem si ON si.ID = i.StockItemsID LEFT JOIN LEDGER l ON l.ID = v.PartyLedgerID
 GO
 
--- w14 (012 voucher entry): a voucher's attached files, kept under the voucher's Guid (012 frmAttachments,
--- frmDisplayAttachments): file name, extension, the file's path and a description.
-CREATE TABLE ATTACHMENTS (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, GUID nvarchar(50) NULL, FILENAME nvarchar(255) NULL, EXTENSION nvarchar(20) NULL, SERVERFILENAME nvarchar(1000) NULL, DESCRIPTION nvarchar(255) NULL)
-GO
--- The print definitions a voucher prints with (012 GridContainerNew.GetInvoiceParameters): margins and page
--- width/height in tenths of a millimetre, paper name, orientation, printer; a voucher without one prints on A4.
+-- w14 (012 voucher entry, continued): the print definitions a voucher prints with (012 GridContainerNew.GetInvoiceParameters):
+-- margins and page width/height in tenths of a millimetre, paper name, orientation, printer; a voucher without one prints on A4.
 CREATE TABLE PrintDefinitionDetails (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, leftmargin int NULL, rightmargin int NULL, topmargin int NULL, bottommargin int NULL, pagesize nvarchar(50) NULL, width int NULL, height int NULL, orientation nvarchar(20) NULL, printer nvarchar(255) NULL)
 GO
