@@ -53,6 +53,10 @@ Public Class Memorize
 		End Set
 	End Property
 
+	''' <summary>The voucher memorized and its amount (kept with a new entry).</summary>
+	Public Property VoucherID As Integer
+	Public Property TotalAmount As Decimal
+
 	Public Property DocumentName() As String
 		Get
 			Return mDocumentname
@@ -144,7 +148,7 @@ Public Class Memorize
 	End Function
 
 	Private Function InsertData(ByVal DocumentName As String, ByVal RemindMe As Boolean, ByVal HowOften As String, ByVal StartDate As Date) As Boolean
-		Return New MemorizeDAL().Insert(DocumentName, RemindMe, HowOften, StartDate)
+		Return New MemorizeDAL().Insert(DocumentName, RemindMe, HowOften, StartDate, VoucherID, TotalAmount)
 	End Function
 
 	Private Function UpdateData(ByVal ID As Integer, ByVal DocumentName As String, ByVal RemindMe As Boolean, ByVal HowOften As String, ByVal StartDate As Date) As Boolean

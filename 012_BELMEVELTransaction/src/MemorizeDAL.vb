@@ -11,8 +11,9 @@ Public Class MemorizeDAL
         Return db.GetDataTableSQL("SELECT * FROM MemorizedDocuments WHERE ID = @p0", ID)
     End Function
 
-    Public Function Insert(ByVal DocumentName As String, ByVal RemindMe As Boolean, ByVal HowOften As String, ByVal StartDate As Date) As Boolean
-        Return db.ExecSQLQuery("INSERT INTO MemorizedDocuments (DocumentName, RemindMe, HowOften, StartDate) VALUES (@p0, @p1, @p2, @p3)", DocumentName, RemindMe, HowOften, StartDate) > 0
+    ''' <summary>A new entry, of the voucher memorized (its ID and amount).</summary>
+    Public Function Insert(ByVal DocumentName As String, ByVal RemindMe As Boolean, ByVal HowOften As String, ByVal StartDate As Date, Optional ByVal VoucherID As Integer = 0, Optional ByVal TotalAmount As Decimal = 0) As Boolean
+        Return db.ExecSQLQuery("INSERT INTO MemorizedDocuments (DocumentName, RemindMe, HowOften, StartDate, VoucherID, TotalAmount) VALUES (@p0, @p1, @p2, @p3, @p4, @p5)", DocumentName, RemindMe, HowOften, StartDate, VoucherID, TotalAmount) > 0
     End Function
 
     ''' <summary>Writes the entry with that ID back.</summary>

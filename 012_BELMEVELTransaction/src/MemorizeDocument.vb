@@ -68,12 +68,17 @@ Public Class MemorizeDocument
 		Dim memorizedocument As New Memorize(vID)
 		D20_DocumentFrequency.Populate(cboHowOften)
 
-		With memorizedocument
-			txtDocumentName.Text = .DocumentName
-			chkRemindMe.Checked = .RemindMe
-            cboHowOften.Text = .HowOften
-            dtpStartDate.Value = .StartDate
-		End With
+		' A new entry (no ID) starts today; an entry being edited shows its own values.
+		If vID = 0 Then
+			dtpStartDate.Value = Date.Today
+		Else
+			With memorizedocument
+				txtDocumentName.Text = .DocumentName
+				chkRemindMe.Checked = .RemindMe
+				cboHowOften.Text = .HowOften
+				dtpStartDate.Value = .StartDate
+			End With
+		End If
 
 	End Sub
 
@@ -110,6 +115,10 @@ Public Class MemorizeDocument
 		End If
 
 		With mMemorize
+			If mParam IsNot Nothing AndAlso mParam.voucher IsNot Nothing Then
+				.VoucherID = mParam.voucher.PrimaryKeyID
+				.TotalAmount = mParam.voucher.Amount
+			End If
 			.DocumentName = Trim(txtDocumentName.Text)
 			.RemindMe = chkRemindMe.Checked
             .HowOften = cboHowOften.Text
@@ -120,7 +129,7 @@ Public Class MemorizeDocument
         ' The form closes only when the save succeeds. On failure it stays open with the entered
         ' values.
         If mMemorize.Save = True Then
-            Dispose()
+            Close()
         End If
 
 

@@ -33,6 +33,8 @@ Public Class MemorizedDocumentList
 				LoadMsgBox.ShowDialog(LoadMsgBox.GetMessage("S16"))
 				Exit Sub
 			End If
+			VouchersID = DataGridView1.CurrentRow.Tag
+			DialogResult = DialogResult.OK
 
 			Close()
 		End If

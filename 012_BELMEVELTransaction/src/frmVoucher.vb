@@ -223,7 +223,7 @@ Public Class frmVoucher
     ''' cannot be told apart from passing MinValue explicitly.
     ''' </summary>
     Public Sub New(ByVal iVouchersID As Integer, ByVal bMemorizedDocument As Boolean, ByVal bDummyAddMode As Boolean, Optional ByVal MemorizeDate As DateTime = Nothing)
-        Me.New(iVouchersID)
+        Me.New(If(bMemorizedDocument, CInt(CheckNullDecimal(New Global.BELMEVEL.DBMisc().ExecuteQueryReturnField("SELECT VoucherID FROM MemorizedDocuments WHERE ID = @p0", iVouchersID))), iVouchersID))
         IsMemorizedEntry = bMemorizedDocument
         IsDummyAddMode = bDummyAddMode
         If MemorizeDate <> Nothing Then StartDateTime = MemorizeDate
@@ -968,8 +968,21 @@ Public Class frmVoucher
         ShowDebitCreditTotal()
     End Sub
 
+    ''' <summary>
+    ''' Memorizes the voucher on screen (a new one is saved first) as a document to recall, with
+    ''' its name and reminder (MemorizeDocument).
+    ''' </summary>
     Protected Overrides Sub Memorize()
-
+        Dim id As Integer = VouchersID
+        If id = 0 Then
+            IStartSavingVoucher()
+            Save()
+            If Not IsSaved Then Exit Sub
+            id = voucher.PrimaryKeyID
+        End If
+        Using document As New MemorizeDocument With {.Parameters = New ParamMemorize With {.voucher = DRADEREL.Voucher.GetVoucher(id)}}
+            document.ShowDialog(Me)
+        End Using
     End Sub
 
 
@@ -1011,6 +1024,10 @@ Public Class frmVoucher
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = (Keys.Control Or Keys.A) Then
             If ValidateForm() Then Save()
+            Return True
+        End If
+        If keyData = (Keys.Control Or Keys.M) Then
+            If ValidateForm() Then Memorize()
             Return True
         End If
         Return MyBase.ProcessCmdKey(msg, keyData)

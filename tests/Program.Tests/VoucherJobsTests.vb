@@ -105,7 +105,7 @@ Public Class VoucherJobsTests
         db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Vendor DN')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Returns DN', 140)",
                    "INSERT INTO VoucherPrefix (VTypeID, Particulars) VALUES (8, 'DN/')", "INSERT INTO VoucherSuffix (VTypeID, Particulars) VALUES (8, '/26')",
                    "INSERT INTO VoucherRestartNumbering (VTypeID, RestartFrom, Particulars, StartingNo) VALUES (8, '2026-12-01', 'Additional', 'auto')",
-                   "INSERT INTO Vouchers (EntityType, VoucherTypesID, VoucherNumber, VoucherDate, Narration) VALUES ('DebitNote', 8, 'DN/7/26', '2026-11-20', 'Numbered DN')")
+                   "INSERT INTO Vouchers (EntityType, VoucherTypesID, VoucherNumber, VoucherDate, Narration, Amount) VALUES ('DebitNote', 8, 'DN/7/26', '2026-11-20', 'Numbered DN', 40)")
         WithMain(Sub(main)
                      Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Debit Note")
                      For Each day As String In New String() {"10/12/2026", "05/12/2026"}
@@ -184,6 +184,45 @@ Public Class VoucherJobsTests
         Assert.Equal("Ten Lakh Only", words.Convert(1000000D))
         Assert.Equal("Two Crore Forty Thousand Five Only", words.Convert(20040005D))
         Assert.Equal("Rupees Three Hundred And Five Only", words.Convert(300.05D))
+    End Sub
+
+    <Fact>
+    Public Sub AMemorizedVoucherIsRemindedOnTheHomePageAndRecalledAsANewVoucher()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Memo Rent')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Memo Cash', 210)")
+        Dim page As String = Nothing
+        WithMain(Sub(main)
+                     Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Payment")
+                     voucher.Controls.Find("txt_Narration", True).Single().Text = "Memorized rent"
+                     VoucherEntryTests.Enter(voucher, 1, 3, "Memo Rent")
+                     VoucherEntryTests.Enter(voucher, 1, 8, "700")
+                     VoucherEntryTests.Enter(voucher, 2, 3, "Memo Cash")
+                     VoucherEntryTests.Enter(voucher, 2, 9, "700")
+                     Answering(Sub(f)
+                                   CType(Field(f, "txtDocumentName"), Control).Text = "Rent every day"
+                                   CType(Field(f, "cboHowOften"), ComboBox).SelectedIndex = 0
+                                   f.BeginInvoke(New Action(AddressOf CType(Field(f, "ButtonOK"), Button).PerformClick))
+                               End Sub, Sub() Press(voucher, Keys.Control Or Keys.M))
+                     voucher.Close()
+
+                     Dim home As Form = CType(Activator.CreateInstance(GetType(MDIMain).Assembly.GetType("BELMEVEL.UI.frmHomePage")), Form)
+                     home.Show()
+                     page = Field(home, "pageHtml").ToString()
+                     home.Close()
+
+                     Dim list As ListView = main.MdiChildren.OfType(Of TransactionForm)().Single().Controls.OfType(Of ListView)().Single()
+                     list.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "MemorizedDocumentList").Selected = True
+                     Answering(Sub(f)
+                                   Dim rows As DataGridView = CType(Field(f, "DataGridView1"), DataGridView)
+                                   rows.CurrentCell = rows.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(0).Value).StartsWith("Rent every day")).Cells(0)
+                                   f.BeginInvoke(New Action(AddressOf CType(Field(f, "OK_Button"), Button).PerformClick))
+                               End Sub, Sub() GetType(ListView).GetMethod("OnItemActivate", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(list, New Object() {EventArgs.Empty}))
+                     Dim recalled As Form = main.MdiChildren.Single(Function(f) f.GetType().Name = "frmVoucher" AndAlso f.Visible)
+                     Assert.Equal({"Memo Rent", "700", "Memo Cash", "700"}, {Grid(recalled)(1, 3).Text, Grid(recalled)(1, 8).Text, Grid(recalled)(2, 3).Text, Grid(recalled)(2, 9).Text})
+                     Press(recalled, Keys.Control Or Keys.A)
+                 End Sub)
+        Assert.Contains("Rent every day", page)
+        Assert.Equal("700", db.Query("HomeCo", "SELECT m.TotalAmount FROM MemorizedDocuments m INNER JOIN Vouchers v ON v.VouchersID = m.VoucherID WHERE v.Narration = 'Memorized rent'").Rows.Cast(Of DataRow)().Select(Function(r) CDec(r(0)).ToString("0")).Single())
+        Assert.Equal(2, db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Narration = 'Memorized rent'").Rows.Count)
     End Sub
 
     <Fact>

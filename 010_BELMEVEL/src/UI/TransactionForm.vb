@@ -13,7 +13,7 @@ Namespace UI
 
         Private WithEvents lvVouchers As New ListView With {.Dock = DockStyle.Fill, .View = View.List, .MultiSelect = False}
 
-        ''' <summary>Lists the company's voucher types (VoucherType rows), then the voucher list (by its name).</summary>
+        ''' <summary>Lists the company's voucher types (VoucherType rows), then the voucher list and the memorized vouchers (by their names).</summary>
         Public Sub New()
             Text = "Transactions"
             Controls.Add(lvVouchers)
@@ -21,12 +21,17 @@ Namespace UI
                 lvVouchers.Items.Add(New ListViewItem(CStr(row("Name"))) With {.Tag = row("VoucherType_Id")})
             Next
             lvVouchers.Items.Add(New ListViewItem(GetType(BELMEVEL.Transaction.frmEditVouchers).Name) With {.Tag = GetType(BELMEVEL.Transaction.frmEditVouchers)})
+            lvVouchers.Items.Add(New ListViewItem(GetType(BELMEVEL.Transaction.MemorizedDocumentList).Name) With {.Tag = GetType(BELMEVEL.Transaction.MemorizedDocumentList)})
         End Sub
 
         ''' <summary>Opens the chosen voucher type's entry screen (double click or Enter).</summary>
         Private Sub lvVouchers_ItemActivate(ByVal sender As Object, ByVal e As EventArgs) Handles lvVouchers.ItemActivate
             If lvVouchers.SelectedItems.Count = 0 Then Exit Sub
             With lvVouchers.SelectedItems(0)
+                If .Tag Is GetType(BELMEVEL.Transaction.MemorizedDocumentList) Then
+                    RecallMemorizedVoucher(Date.Today)
+                    Exit Sub
+                End If
                 If TypeOf .Tag Is Type Then
                     Dim f As Form = CType(Activator.CreateInstance(CType(.Tag, Type)), Form)
                     f.MdiParent = MdiParent
@@ -35,6 +40,15 @@ Namespace UI
                 End If
                 WindowFactory.LoadVoucherEntry(.Text, "", CInt(.Tag), False, .Index, True)
             End With
+        End Sub
+
+        ''' <summary>The memorized voucher chosen in the memorized document list opens as a new voucher dated memorizeDate.</summary>
+        Friend Sub RecallMemorizedVoucher(ByVal memorizeDate As Date)
+            Using list As New BELMEVEL.Transaction.MemorizedDocumentList With {.MemorizeDate = memorizeDate}
+                If list.ShowDialog(Me) <> DialogResult.OK OrElse list.VouchersID = 0 Then Exit Sub
+                Dim f As New BELMEVEL.Transaction.frmVoucher(list.VouchersID, True, True, memorizeDate) With {.MdiParent = MdiParent}
+                f.Show()
+            End Using
         End Sub
 
         Public Shared Property DefInstance() As TransactionForm

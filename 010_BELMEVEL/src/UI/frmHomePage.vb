@@ -212,6 +212,7 @@ Namespace UI
             Dim period As DataTable = New DBHelper().GetDataTable("tblAccountingPeriods")
             If period.Rows.Count > 0 Then lblPeriod.Text = CStr(period.Rows(0)("FiscalPeriod"))
             RecentVouchersList()
+            DisplayMemorisedVouchers()
             LoadWebpage()
         End Sub
 
@@ -258,7 +259,15 @@ Namespace UI
         End Sub
 
 #Region "DisplayMemorisedVouchers"
+        ''' <summary>The memorized vouchers whose reminder is due (their next date today or before), with their amounts.</summary>
         Private Sub DisplayMemorisedVouchers()
+            Dim due As DataRow() = New BELMEVEL.Transaction.ReminderDate().GetMemorizedData().Rows.Cast(Of DataRow)().Where(Function(r) Not IsDBNull(r("RemindMe")) AndAlso CBool(r("RemindMe")) AndAlso CDate(r("StartDate")) <= Date.Today).ToArray()
+            If due.Length = 0 Then Exit Sub
+            pageHtml.Append("<h3>Memorized Vouchers</h3><table><tr><th>Document</th><th>Due</th><th>Amount</th></tr>")
+            For Each r As DataRow In due
+                pageHtml.Append("<tr><td>" & System.Net.WebUtility.HtmlEncode(CStr(r("DocumentName"))) & "</td><td>" & Format(r("StartDate"), "dd-MMM-yyyy") & "</td><td align='right'>" & Format(CheckNullDecimal(r("TotalAmount")), "0.00") & "</td></tr>")
+            Next
+            pageHtml.Append("</table>")
         End Sub
 #End Region
 
