@@ -130,7 +130,15 @@ Public Class frmInventoryAllocationNew : Inherits XtraBaseDialog : Implements II
     End Function
     Private Function FillAdditionalCost(ByVal rowIndex As Integer, ByVal BAL As BatchAllocations) As Integer
     End Function
+    ''' <summary>
+    ''' The item's rate as of the voucher's date for its party (ItemPrice: the party's last rate,
+    ''' else the last rate): a selling rate in a sales voucher or credit note, else a buying rate.
+    ''' </summary>
     Private Function FillDefault_PriceListRate(ByVal IA As InventoryAllocation) As Decimal
+        Dim rate, discount As Decimal
+        Dim price As New ItemPrice(IA.StockItemID, Parameters.Voucher.VoucherDate, Parameters.Voucher.PartyLedgerID) With {.MainVoucherId = Parameters.Voucher.PrimaryKeyID}
+        price.GetPrice(rate, discount, Parameters.vtDetails Is Nothing OrElse Parameters.vtDetails.ReservedName = "Sales" OrElse Parameters.vtDetails.ReservedName = "Credit Note")
+        Return rate
     End Function
     Private Function GetInventoryAllocationObject(ByVal iRow As Integer) As InventoryAllocation
         If grd(iRow, eCol.Item).Tag Is Nothing Then Return Nothing
@@ -210,6 +218,10 @@ Public Class frmInventoryAllocationNew : Inherits XtraBaseDialog : Implements II
                 End If
                 grd(rowIndex, eCol.Item).Tag = If(found.Length = 0, Nothing, CObj(CInt(found(0)("ID"))))
                 If found.Length > 0 AndAlso rowIndex = grd.RowCount Then grd.RowCount += 1
+                If found.Length > 0 AndAlso grd.GetDecimal(rowIndex, eCol.Rate) = 0 Then
+                    Dim rate As Decimal = FillDefault_PriceListRate(New InventoryAllocation With {.StockItemID = CInt(found(0)("ID"))})
+                    If rate <> 0 Then grd.SetText(rowIndex, eCol.Rate, rate.ToString("0.##"))
+                End If
             Case eCol.Quantity, eCol.Rate, eCol.Amount
                 If sValue <> String.Empty AndAlso Not IsNumeric(sValue) Then Return False
                 grd.SetText(rowIndex, colIndex, sValue)

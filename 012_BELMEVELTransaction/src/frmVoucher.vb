@@ -921,8 +921,10 @@ Public Class frmVoucher
                 AA.List_InventoryAllocations.Add(IA)
             Next
         End If
+        Document.VoucherDate = DTP_VoucherDate.Value.Date
+        If GetPartyAllocationObject() IsNot Nothing Then Document.PartyLedgerID = GetPartyAllocationObject().LedgerID
         Using items As IInventoryAllocation = ChildWindowFactory.GetInventoryAllocationWindow()
-            items.Parameters = New ParamInventoryAllocation With {.AA = AA, .Voucher = Document}
+            items.Parameters = New ParamInventoryAllocation With {.AA = AA, .Voucher = Document, .vtDetails = New VoucherTypeDetails With {.ID = VoucherTypeID, .Name = Text, .ReservedName = Kind}}
             If items.ShowDialog() <> DialogResult.OK Then Return False
         End Using
         ExtraData(rowIndex)("IA") = AA.List_InventoryAllocations

@@ -123,9 +123,10 @@ Public Class VoucherJobsTests
     End Sub
 
     <Fact>
-    Public Sub ASalesVoucherTakesTwoStockItemsOnItsSalesLineAndKeepsThem()
+    Public Sub ASalesVoucherTakesTwoStockItemsOnItsSalesLineAndKeepsThemAndTheNextSaleTakesTheLastRate()
         db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Item Buyer')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Item Sales', 230)",
                    "INSERT INTO tblStockItem (Name) VALUES ('Widget S')", "INSERT INTO tblStockItem (Name) VALUES ('Gadget S')")
+        Dim lastRate As String = Nothing
         Dim type = Sub(g As GridExtensions.DataEntryGrid, row As Integer, col As Integer, text As String)
                        g.CurrentCell.MoveTo(row, col)
                        g.CurrentCell.StartEdit()
@@ -145,7 +146,20 @@ Public Class VoucherJobsTests
                                                                End Sub)), Sub() VoucherEntryTests.Enter(voucher, 2, 3, "Item Sales"))
                      Assert.Equal("130", Grid(voucher)(2, 9).Text)
                      Press(voucher, Keys.Control Or Keys.A)
+
+                     ' The next sale of the item to the party takes its last rate (ItemPrice).
+                     VoucherEntryTests.Enter(voucher, 1, 3, "Item Buyer")
+                     VoucherEntryTests.Enter(voucher, 1, 8, "150")
+                     Answering(Sub(f) f.BeginInvoke(New Action(Sub()
+                                                                   Dim g As GridExtensions.DataEntryGrid = CType(Field(f, "grd"), GridExtensions.DataEntryGrid)
+                                                                   type(g, 1, 1, "Widget S")
+                                                                   lastRate = g(1, 3).Text
+                                                                   type(g, 1, 2, "3")
+                                                                   g.RaiseCurrentCellKeyDown(New KeyEventArgs(Keys.Control Or Keys.A))
+                                                               End Sub)), Sub() VoucherEntryTests.Enter(voucher, 2, 3, "Item Sales"))
+                     Assert.Equal("150", Grid(voucher)(2, 9).Text)
                  End Sub)
+        Assert.Equal("50", lastRate)
         Dim items As String() = db.Query("HomeCo", "SELECT s.Name, i.Quantity, i.Rate, i.Amount, l.Name FROM InventoryAllocation i INNER JOIN Vouchers v ON v.VouchersID = i.VouchersID INNER JOIN tblStockItem s ON s.ID = i.StockItemsID INNER JOIN LEDGER l ON l.ID = i.LedgerID WHERE v.Narration = 'Two items sold' ORDER BY i.InventoryAllocationID").Rows.Cast(Of DataRow)().Select(Function(r) String.Format("{0} {1:0} {2:0} {3:0} {4}", r(0), CDec(r(1)), CDec(r(2)), CDec(r(3)), r(4))).ToArray()
         Assert.Equal(New String() {"Widget S 2 50 100 Item Sales", "Gadget S 1 30 30 Item Sales"}, items)
     End Sub

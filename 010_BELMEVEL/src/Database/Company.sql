@@ -1604,3 +1604,21 @@ GO
 -- margins and page width/height in tenths of a millimetre, paper name, orientation, printer; a voucher without one prints on A4.
 CREATE TABLE PrintDefinitionDetails (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, leftmargin int NULL, rightmargin int NULL, topmargin int NULL, bottommargin int NULL, pagesize nvarchar(50) NULL, width int NULL, height int NULL, orientation nvarchar(20) NULL, printer nvarchar(255) NULL)
 GO
+-- The item rate lookup of an invoice line (012 ItemPrice): the item lines of the saved vouchers with their party
+-- (belmeVelTrn_Stock), the sales-side (_tinv: sales, credit notes) and purchase-side (tinv: purchases, debit notes)
+-- vouchers, the voucher types with their side (1 sales, -1 purchase), the ledger discounts and the items' standard
+-- selling/buying rates (none kept yet).
+CREATE VIEW belmeVelTrn_Stock AS SELECT i.VouchersID AS VoucherID, i.StockItemsID AS ItemCode, i.Rate AS rate, CAST(0 AS decimal(18,4)) AS DiscountPercentage, i.InventoryAllocationID AS vch_num, v.PartyLedgerID AS ledgercode FROM InventoryAllocation i INNER JOIN Vouchers v ON v.VouchersID = i.VouchersID
+GO
+CREATE VIEW _tinv AS SELECT v.VouchersID AS Vch_code, v.VoucherTypesID AS VchType, v.IsCancelled AS Cancelled, v.VoucherDate AS Vch_Date, v.VouchersID AS vch_num, CAST(NULL AS int) AS LedConDisId FROM Vouchers v INNER JOIN VoucherType t ON t.VoucherType_Id = v.VoucherTypesID WHERE t.TypeOfVoucher IN (20, 2)
+GO
+CREATE VIEW tinv AS SELECT v.VouchersID AS Vch_code, v.VoucherTypesID AS VchType, v.IsCancelled AS Cancelled, v.VoucherDate AS Vch_Date, v.VouchersID AS vch_num, CAST(NULL AS int) AS LedConDisId FROM Vouchers v INNER JOIN VoucherType t ON t.VoucherType_Id = v.VoucherTypesID WHERE t.TypeOfVoucher IN (11, 3)
+GO
+CREATE VIEW belmeVelMst_Type AS SELECT VoucherType_Id AS Vouchernumber, CASE WHEN TypeOfVoucher IN (11, 3) THEN -1 ELSE 1 END AS SalesOrPurchase FROM VoucherType
+GO
+CREATE VIEW tacc AS SELECT VoucherType_Id AS Vch_Type FROM VoucherType
+GO
+CREATE TABLE tLedConDis_Trn (LedConDis_Id int IDENTITY(1,1) NOT NULL PRIMARY KEY, LedgerID int NULL, DiscountPercentage decimal(18,4) NULL)
+GO
+CREATE TABLE belmeVelMst_Stock (ItemCode int NOT NULL PRIMARY KEY, SellingRate decimal(18,4) NULL, PurchaseRate decimal(18,4) NULL, SellingDiscount decimal(18,4) NULL, PurchaseDiscount decimal(18,4) NULL)
+GO
