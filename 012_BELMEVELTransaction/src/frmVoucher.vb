@@ -1185,7 +1185,11 @@ Public Class frmVoucher
                     Return False
                 End If
                 ExtraData(rowIndex) = If(found.Length = 0, Nothing, New Hashtable From {{"LedgerID", CInt(found(0)("ID"))}})
-                If found.Length > 0 Then LoadInventoryAllocationForm(rowIndex, colIndex, GetAccountingAllocationObject(rowIndex))
+                If found.Length > 0 Then
+                    Dim AA As AccountingAllocation = GetAccountingAllocationObject(rowIndex)
+                    AA.LedgerName = sValue
+                    LoadInventoryAllocationForm(rowIndex, colIndex, AA)
+                End If
             Case eCol.DebitAmt, eCol.CreditAmt
                 If sValue <> String.Empty AndAlso Not IsNumeric(sValue) Then Return False
                 grd.SetText(rowIndex, colIndex, sValue)
