@@ -629,8 +629,10 @@ namespace SqlServer
             {
                 if (r.FieldCount > 0) { rowcount = Results.Write(w, r, inProc, nocount, DeclaredType, AggregateHints(t), browse); return; }
                 while (r.Read()) { }
-                rowcount = Math.Max(0, r.RecordsAffected);
-                w.Done(inProc ? 0xFF : 0xFD, TdsWriter.DoneMore | (nocount ? 0 : TdsWriter.DoneCount), curCmd, rowcount);
+                // SQL Server counts no rows for a CREATE, ALTER or DROP (SQLite would report the last change's count).
+                bool ddl = t.Count > 0 && (t[0].Is("CREATE") || t[0].Is("ALTER") || t[0].Is("DROP"));
+                rowcount = ddl ? 0 : Math.Max(0, r.RecordsAffected);
+                w.Done(inProc ? 0xFF : 0xFD, TdsWriter.DoneMore | (nocount || ddl ? 0 : TdsWriter.DoneCount), curCmd, rowcount);
             }
         }
 

@@ -13,7 +13,7 @@ Namespace UI
 
         Private WithEvents lvVouchers As New ListView With {.Dock = DockStyle.Fill, .View = View.List, .MultiSelect = False}
 
-        ''' <summary>Lists the company's voucher types (VoucherType rows), then the voucher list and the memorized vouchers (by their names).</summary>
+        ''' <summary>Lists the company's voucher types (VoucherType rows), then the voucher list and the memorized vouchers (by their names) and the voucher windows no type's kind opens.</summary>
         Public Sub New()
             Text = "Transactions"
             Controls.Add(lvVouchers)
@@ -22,6 +22,9 @@ Namespace UI
             Next
             lvVouchers.Items.Add(New ListViewItem(GetType(BELMEVEL.Transaction.frmEditVouchers).Name) With {.Tag = GetType(BELMEVEL.Transaction.frmEditVouchers)})
             lvVouchers.Items.Add(New ListViewItem(GetType(BELMEVEL.Transaction.MemorizedDocumentList).Name) With {.Tag = GetType(BELMEVEL.Transaction.MemorizedDocumentList)})
+            For Each name As String In WindowFactory.VoucherWindows
+                lvVouchers.Items.Add(New ListViewItem(name) With {.Tag = name})
+            Next
         End Sub
 
         ''' <summary>Opens the chosen voucher type's entry screen (double click or Enter).</summary>
@@ -30,6 +33,10 @@ Namespace UI
             With lvVouchers.SelectedItems(0)
                 If .Tag Is GetType(BELMEVEL.Transaction.MemorizedDocumentList) Then
                     RecallMemorizedVoucher(Date.Today)
+                    Exit Sub
+                End If
+                If TypeOf .Tag Is String Then
+                    WindowFactory.LoadVoucherWindow(.Text)
                     Exit Sub
                 End If
                 If TypeOf .Tag Is Type Then
