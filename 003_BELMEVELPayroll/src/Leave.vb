@@ -73,31 +73,43 @@ Public Class Leave
         End Set
     End Property
 
+    Private m_Name As String
     Public Property Name() As String Implements ILeave.Name
         Get
+            Return m_Name
         End Get
-        Set(ByVal Value As String)
+        Set(ByVal value As String)
+            m_Name = value
         End Set
     End Property
 
+    Private m_Encashment As Boolean
     Public Property Encashment() As Boolean Implements ILeave.Encashment
         Get
+            Return m_Encashment
         End Get
         Set(ByVal value As Boolean)
+            m_Encashment = value
         End Set
     End Property
 
+    Private m_CarryForward As Boolean
     Public Property CarryForward() As Boolean Implements ILeave.CarryForward
         Get
+            Return m_CarryForward
         End Get
         Set(ByVal value As Boolean)
+            m_CarryForward = value
         End Set
     End Property
 
+    Private m_HalfDay As Boolean
     Public Property HalfDay() As Boolean Implements ILeave.HalfDay
         Get
+            Return m_HalfDay
         End Get
         Set(ByVal value As Boolean)
+            m_HalfDay = value
         End Set
     End Property
 
@@ -105,38 +117,53 @@ Public Class Leave
     ''' The leave limits are Decimal, so they can hold fractional amounts such as 0.5 as well as
     ''' whole numbers.
     ''' </summary>
+    Private m_MinimumLeave As Decimal
     Public Property MinimumLeave() As Decimal Implements ILeave.MinimumLeave
         Get
+            Return m_MinimumLeave
         End Get
         Set(ByVal value As Decimal)
+            m_MinimumLeave = value
         End Set
     End Property
 
+    Private m_MaximumLeave As Decimal
     Public Property MaximumLeave() As Decimal Implements ILeave.MaximumLeave
         Get
+            Return m_MaximumLeave
         End Get
         Set(ByVal value As Decimal)
+            m_MaximumLeave = value
         End Set
     End Property
 
+    Private m_MaximumEncashment As Decimal
     Public Property MaximumEncashment() As Decimal Implements ILeave.MaximumEncashment
         Get
+            Return m_MaximumEncashment
         End Get
         Set(ByVal value As Decimal)
+            m_MaximumEncashment = value
         End Set
     End Property
 
+    Private m_MaximumCarryForward As Decimal
     Public Property MaximumCarryForward() As Decimal Implements ILeave.MaximumCarryForward
         Get
+            Return m_MaximumCarryForward
         End Get
         Set(ByVal value As Decimal)
+            m_MaximumCarryForward = value
         End Set
     End Property
 
+    Private m_AddRate As Decimal
     Public Property AddRate() As Decimal Implements ILeave.AddRate
         Get
+            Return m_AddRate
         End Get
         Set(ByVal value As Decimal)
+            m_AddRate = value
         End Set
     End Property
 
@@ -144,14 +171,43 @@ Public Class Leave
 
 #Region " Methods "
 
+    ''' <summary>Removes the leave type from LeaveMaster; the business-logic plug-ins run around it.</summary>
     Public Overrides Sub Delete()
-
+        PluginManager.RunPreDelete(Me)
+        PayrollQuery.Scalar("DELETE FROM LeaveMaster WHERE LeaveID = @P0", m_ID)
+        PluginManager.RunPostDelete(Me)
     End Sub
 
     Public Overrides Function IsValid() As Boolean
     End Function
 
+    ''' <summary>Reads the leave type of ID back from LeaveMaster (nothing to read for a new one).</summary>
+    Public Overrides Sub Reload()
+        If m_ID = 0 Then Return
+        Dim t As DataTable = PayrollQuery.Table("SELECT * FROM LeaveMaster WHERE LeaveID = @P0", m_ID)
+        If t.Rows.Count = 0 Then Return
+        Dim r As DataRow = t.Rows(0)
+        m_Name = CStr(r("LeaveName"))
+        m_MinimumLeave = If(IsDBNull(r("MinimumLeave")), 0, CDec(r("MinimumLeave")))
+        m_MaximumLeave = If(IsDBNull(r("MaximumLeave")), 0, CDec(r("MaximumLeave")))
+        m_Encashment = CBool(r("Encashment"))
+        m_CarryForward = CBool(r("CarryForward"))
+        m_HalfDay = CBool(r("HalfDay"))
+        m_MaximumEncashment = If(IsDBNull(r("MaxEncashment")), 0, CDec(r("MaxEncashment")))
+        m_MaximumCarryForward = If(IsDBNull(r("MaxCarryForward")), 0, CDec(r("MaxCarryForward")))
+        m_AddRate = If(IsDBNull(r("AddRate")), 0, CDec(r("AddRate")))
+    End Sub
+
+    ''' <summary>Adds the leave type to LeaveMaster (ID 0) or stores its new values; the business-logic plug-ins run around it.</summary>
     Public Overrides Sub Save()
+        PluginManager.RunPreSave(Me)
+        Dim values As Object() = {m_Name, m_MinimumLeave, m_MaximumLeave, m_Encashment, m_CarryForward, m_HalfDay, m_MaximumEncashment, m_MaximumCarryForward, m_AddRate, m_ID}
+        If m_ID = 0 Then
+            m_ID = CInt(PayrollQuery.Scalar("INSERT INTO LeaveMaster (LeaveName, MinimumLeave, MaximumLeave, Encashment, CarryForward, HalfDay, MaxEncashment, MaxCarryForward, AddRate) VALUES (@P0, @P1, @P2, @P3, @P4, @P5, @P6, @P7, @P8); SELECT SCOPE_IDENTITY()", values))
+        Else
+            PayrollQuery.Scalar("UPDATE LeaveMaster SET LeaveName = @P0, MinimumLeave = @P1, MaximumLeave = @P2, Encashment = @P3, CarryForward = @P4, HalfDay = @P5, MaxEncashment = @P6, MaxCarryForward = @P7, AddRate = @P8 WHERE LeaveID = @P9", values)
+        End If
+        PluginManager.RunPostSave(Me)
     End Sub
 
     ''' <summary>

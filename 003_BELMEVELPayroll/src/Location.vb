@@ -72,24 +72,44 @@ Public Class Location
     End Property
 
 
+    Private m_Name As String
     Public Property Name() As String Implements ILocation.Name
         Get
+            Return m_Name
         End Get
         Set(ByVal Value As String)
+            m_Name = Value
         End Set
     End Property
 #End Region
 
 #Region " Methods "
 
+    ''' <summary>Removes the location from Location; the business-logic plug-ins run around it.</summary>
     Public Overrides Sub Delete()
-
+        PluginManager.RunPreDelete(Me)
+        PayrollQuery.Scalar("DELETE FROM Location WHERE LocationID = @P0", m_ID)
+        PluginManager.RunPostDelete(Me)
     End Sub
 
     Public Overrides Function IsValid() As Boolean
     End Function
 
+    ''' <summary>Reads the location of ID back from Location (nothing to read for a new one).</summary>
+    Public Overrides Sub Reload()
+        If m_ID = 0 Then Return
+        m_Name = CStr(PayrollQuery.Scalar("SELECT Location FROM Location WHERE LocationID = @P0", m_ID))
+    End Sub
+
+    ''' <summary>Adds the location (ID 0) or stores its new name; the business-logic plug-ins run around it.</summary>
     Public Overrides Sub Save()
+        PluginManager.RunPreSave(Me)
+        If m_ID = 0 Then
+            m_ID = CInt(PayrollQuery.Scalar("INSERT INTO Location (Location) VALUES (@P0); SELECT SCOPE_IDENTITY()", m_Name))
+        Else
+            PayrollQuery.Scalar("UPDATE Location SET Location = @P0 WHERE LocationID = @P1", m_Name, m_ID)
+        End If
+        PluginManager.RunPostSave(Me)
     End Sub
 
     ''' <summary>

@@ -11,7 +11,7 @@ Public Class PayrollGalleryTests
     End Sub
 
     ''' <summary>Opens Tools > Payroll in main and, in the gallery, each entry of path in turn (Enter); gives the window opened last.</summary>
-    Private Shared Function OpenFromGallery(ByVal main As MDIMain, ByVal ParamArray path As String()) As Form
+    Friend Shared Function OpenFromGallery(ByVal main As MDIMain, ByVal ParamArray path As String()) As Form
         CType(Field(main, "bbiPayroll"), DevExpress.XtraBars.BarItem).PerformClick()
         Application.DoEvents()
         Dim gallery As Form = main.MdiChildren.Last(Function(f) f.GetType().Name = "frmPayrollGalleryNew")
@@ -26,7 +26,7 @@ Public Class PayrollGalleryTests
     End Function
 
     ''' <summary>Runs action in the main window, closing (and noting the captions of) the messages it shows.</summary>
-    Private Shared Function InMain(ByVal action As Action(Of MDIMain)) As List(Of String)
+    Friend Shared Function InMain(ByVal action As Action(Of MDIMain)) As List(Of String)
         Dim shown As New List(Of String)
         Dim closer As New Timer With {.Interval = 200}
         AddHandler closer.Tick, Sub()
@@ -118,7 +118,7 @@ Public Class PayrollGalleryTests
     End Sub
 
     ''' <summary>Shows report window f (a grid report) for April 2026 (F5 after the dates); its rows.</summary>
-    Private Shared Function ReportRows(ByVal f As Form) As DataTable
+    Friend Shared Function ReportRows(ByVal f As Form) As DataTable
         CType(Field(f, "dtEditStartDate"), DateTimePicker).Value = New Date(2026, 4, 1)
         CType(Field(f, "dtEditEndDate"), DateTimePicker).Value = New Date(2026, 4, 30)
         Press(f, Keys.F5)

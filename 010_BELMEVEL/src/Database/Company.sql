@@ -1599,3 +1599,17 @@ GO
 -- the bridge writes them, else the company's VoucherType list).
 CREATE VIEW vw_BELMEVEL_SalesReportDatewise AS SELECT si.Name AS Stock_Item_Name, CAST(NULL AS nvarchar(255)) AS Stock_Group_Name, v.VoucherDate AS [Date], i.Quantity AS Quantity_Billed, i.Amount, i.Rate, MONTH(v.VoucherDate) AS [Month], YEAR(v.VoucherDate) AS [Year], l.Name AS Ledger_Name, v.VoucherNumber AS Voucher_No, COALESCE(t.Name, vt.Name) AS Voucher_Type_Name FROM InventoryAllocation i JOIN Vouchers v ON v.VouchersID = i.VouchersID LEFT JOIN VoucherTypes t ON t.VoucherTypesID = v.VoucherTypesID LEFT JOIN VoucherType vt ON vt.VoucherType_Id = v.VoucherTypesID LEFT JOIN tblStockItem si ON si.ID = i.StockItemsID LEFT JOIN LEDGER l ON l.ID = v.PartyLedgerID
 GO
+-- w18b (003 payroll, the rest): a leave type's encashment, carry-forward and half-day rules (frmLeave,
+-- names as 003 LeaveDataset's leave master).
+ALTER TABLE LeaveMaster ADD Encashment bit NOT NULL DEFAULT 0
+GO
+ALTER TABLE LeaveMaster ADD CarryForward bit NOT NULL DEFAULT 0
+GO
+ALTER TABLE LeaveMaster ADD HalfDay bit NOT NULL DEFAULT 0
+GO
+ALTER TABLE LeaveMaster ADD MaxEncashment decimal(18,2) NULL
+GO
+ALTER TABLE LeaveMaster ADD MaxCarryForward decimal(18,2) NULL
+GO
+ALTER TABLE LeaveMaster ADD AddRate decimal(18,2) NULL
+GO
