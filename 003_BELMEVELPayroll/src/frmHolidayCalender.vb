@@ -50,7 +50,7 @@ Public Class frmHolidayCalender
     ''' A date with no holiday enters create mode; a date with a holiday loads it in alter mode and
     ''' shows the delete button.
     ''' </summary>
-    Private Sub sControl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub sControl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sControl.Click
         lblDate.Text = sControl.SelectionStart.ToLongDateString
         ' Hidden first, so the delete panel only reappears when the selected date holds a holiday.
         pnlDelete.Visible = False
@@ -161,6 +161,7 @@ Public Class frmHolidayCalender
     Private Sub AddHolidaysToScheduler()
         'Checking holiday exist or not
         h.LoadCollection(v)
+        fAllHolidays = New DevExpress.XtraScheduler.Native.HolidayBaseCollection
         Dim dt As DataTable
         dt = v.DataSource
         If (dt IsNot Nothing) Then
@@ -178,6 +179,7 @@ Public Class frmHolidayCalender
                 Dim c As Integer = CDate(dr("HolidayDate")).Year
                 dtHd = New Date(c, a, b)
                 Dim app As Appointment = Holiday.CreateHoliday(dtHd, Description)
+                fAllHolidays.Add(CType(app, Holiday))
                 app.CustomFields("cfID") = dr("ID")
                 app.CustomFields("cfHolidayID") = dr("HolidayMasterID")  'Holiday ID
 
@@ -297,10 +299,20 @@ Public Class frmHolidayCalender
         End If
     End Function
     ''' <summary>
-    ''' Ctrl+S and Ctrl+F4 never reach the base handler; every other key does.
+    ''' Ctrl+S and Ctrl+F4 never reach the base handler; every other key does. Ctrl+S saves the
+    ''' holiday entered for the selected date and shows the calendar again with it.
     ''' </summary>
     Protected Overloads Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If (keyData = (Keys.Control Or Keys.S)) Then
+            If Not IsUpdatedSucessFully() Then
+                Dim shown As Date = sControl.Start
+                ClearScheduler(sControl)
+                AddHolidaysToScheduler()
+                SetHolidays()
+                sControl.Start = shown
+                sControl_Click(sControl, EventArgs.Empty)
+            End If
+            Return True
         ElseIf (keyData = (Keys.Control Or Keys.F4)) Then
             btnClose_Click(Me, Nothing)
         Else

@@ -30,4 +30,28 @@ Public Class PayrollMoreTests
         Assert.Equal("12 True 6", CDec(leave(0)).ToString("0.##") & " " & CBool(leave(1)) & " " & CDec(leave(2)).ToString("0.##"))
         Assert.Equal(1, db.Query("HomeCo", "SELECT LocationID FROM Location WHERE Location = 'Pune Works'").Rows.Count)
     End Sub
+    <Fact>
+    Public Sub TheHolidayCalendarSavesTheHolidayOfTheDayChosen()
+        Dim day As New Date(Today.Year, 8, 15)
+        PayrollGalleryTests.InMain(Sub(main)
+                                       Dim f As Form = OpenFromGallery(main, "Masters", "Holiday Calendar")
+                                       Dim navigator As MonthCalendar = CType(Field(f, "dtNavigator"), MonthCalendar)
+                                       navigator.SetDate(day)
+                                       Raise(navigator, "OnDateSelected", New DateRangeEventArgs(day, day))
+                                       Raise(CType(Field(f, "sControl"), Control), "OnClick", EventArgs.Empty)
+                                       CType(Field(f, "txtHoliday"), Control).Text = "Independence Day"
+                                       CType(Field(f, "txtNoOfDays"), Control).Text = "1"
+                                       CType(Field(f, "chkPaidHoliday"), CheckBox).Checked = True
+                                       Press(f, Keys.Control Or Keys.S)
+                                       Assert.Equal(1, CType(Field(f, "sControl"), ListView).Items.Count)
+                                   End Sub)
+        Dim row As DataRow = db.Query("HomeCo", "SELECT d.HolidayDate, m.IsPaidHoliday FROM HolidayDetl d JOIN HolidayMaster m ON m.ID = d.HolidayMasterID WHERE m.Description = 'Independence Day'").Rows(0)
+        Assert.Equal(day, CDate(row(0)).Date)
+        Assert.True(CBool(row(1)))
+    End Sub
+
+    ''' <summary>Runs control c's protected handler name (as the user's action raises it).</summary>
+    Private Shared Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
+        c.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})
+    End Sub
 End Class
