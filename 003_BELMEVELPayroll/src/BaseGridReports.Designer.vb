@@ -134,6 +134,7 @@ Partial Class BaseGridReports
         Me.PanelControl2.Name = "PanelControl2"
         Me.PanelControl2.Size = New System.Drawing.Size(993, 61)
         Me.PanelControl2.TabIndex = 35
+        Me.PanelControl2.Controls.AddRange(New System.Windows.Forms.Control() {Me.dtEditStartDate, Me.dtEditEndDate, Me.Label1, Me.Label2, Me.btnApply})
         '
         'GridView1
         '

@@ -203,6 +203,7 @@ Partial Class BaseMasterReports
         Me.NavGroupEmployeeDetails.GroupClientHeight = 81
         Me.NavGroupEmployeeDetails.ItemLinks.Add(Me.NavEmployee)
         Me.NavGroupEmployeeDetails.ItemLinks.Add(Me.NavEmpClass)
+        Me.NavBarControl1.SelectedLink = Me.NavGroupEmployeeDetails.ItemLinks(0)
         Me.NavGroupEmployeeDetails.Name = "NavGroupEmployeeDetails"
         Me.NavGroupEmployeeDetails.SmallImageIndex = 6
         '

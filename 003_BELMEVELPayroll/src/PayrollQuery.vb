@@ -16,6 +16,13 @@ Friend Module PayrollQuery
         Return result
     End Function
 
+    ''' <summary>The rows of sql as the one table of a data set (a report's data).</summary>
+    Friend Function Rows(ByVal sql As String, ByVal ParamArray values() As Object) As DataSet
+        Dim ds As New DataSet()
+        ds.Tables.Add(Table(sql, values))
+        Return ds
+    End Function
+
     ''' <summary>Runs sql and gives its first value (Nothing without rows).</summary>
     Friend Function Scalar(ByVal sql As String, ByVal ParamArray values() As Object) As Object
         Using cn As New SqlConnection(BELMEVEL.Constants.strConn), cmd As New SqlCommand(sql, cn)

@@ -31,16 +31,20 @@ Friend Class rptHoliday
         End Get
     End Property
 
+    ''' <summary>The list's rows, as the master-list window shows them.</summary>
     Public Function GetReport() As System.Data.DataSet Implements IReport.GetReport
+        Return PayrollQuery.Rows("SELECT d.HolidayDate AS [Date], m.Description AS Holiday, m.IsPaidHoliday AS Paid, m.TotalDays AS Days FROM HolidayDetl d JOIN HolidayMaster m ON m.ID = d.HolidayMasterID ORDER BY d.HolidayDate")
     End Function
 
     Public Function GetViewsList() As System.Collections.IList Implements IReport.GetViewsList
     End Function
 
     Public Function Name() As String Implements IReport.Name
+        Return "Holidays"
     End Function
 
     Public Function Section() As String Implements IReport.Section
+        Return "Payroll"
     End Function
 
     Public Function UniqueIdentifier() As String Implements IReport.UniqueIdentifier

@@ -31,16 +31,20 @@ Friend Class rptLeave
         End Get
     End Property
 
+    ''' <summary>The list's rows, as the master-list window shows them.</summary>
     Public Function GetReport() As System.Data.DataSet Implements IReport.GetReport
+        Return PayrollQuery.Rows("SELECT LeaveName AS [Leave], MinimumLeave AS Minimum, MaximumLeave AS Maximum, CarryForward AS [Carry Forward], MaxCarryForward AS [Max. Carry Forward], Encashment, MaxEncashment AS [Max. Encashment], HalfDay AS [Half Day] FROM LeaveMaster ORDER BY LeaveName")
     End Function
 
     Public Function GetViewsList() As System.Collections.IList Implements IReport.GetViewsList
     End Function
 
     Public Function Name() As String Implements IReport.Name
+        Return "Leave Types"
     End Function
 
     Public Function Section() As String Implements IReport.Section
+        Return "Payroll"
     End Function
 
     Public Function UniqueIdentifier() As String Implements IReport.UniqueIdentifier

@@ -31,16 +31,20 @@ Friend Class rptWeeklyOff
         End Get
     End Property
 
+    ''' <summary>The list's rows, as the master-list window shows them.</summary>
     Public Function GetReport() As System.Data.DataSet Implements IReport.GetReport
+        Return PayrollQuery.Rows("SELECT DayName AS [Weekly Off], Days FROM WeeklyOff ORDER BY DayName")
     End Function
 
     Public Function GetViewsList() As System.Collections.IList Implements IReport.GetViewsList
     End Function
 
     Public Function Name() As String Implements IReport.Name
+        Return "Weekly Offs"
     End Function
 
     Public Function Section() As String Implements IReport.Section
+        Return "Payroll"
     End Function
 
     Public Function UniqueIdentifier() As String Implements IReport.UniqueIdentifier

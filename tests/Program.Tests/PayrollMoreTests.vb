@@ -50,6 +50,23 @@ Public Class PayrollMoreTests
         Assert.True(CBool(row(1)))
     End Sub
 
+    <Fact>
+    Public Sub TheMasterListsShowTheEmployeesAndTheListChosen()
+        db.Execute("HomeCo", "INSERT INTO EmployeeMaster (EmployeeID, FullName) VALUES ('M-1', 'Meera Iyer')", "INSERT INTO LeaveMaster (LeaveName, MaximumLeave) VALUES ('Sick Leave', 7)")
+        Dim employees As DataTable = Nothing, leaves As DataTable = Nothing
+        PayrollGalleryTests.InMain(Sub(main)
+                                       Dim f As Form = OpenFromGallery(main, "Master Lists")
+                                       Dim grid As DevExpress.XtraGrid.GridControl = CType(Field(f, "grd"), DevExpress.XtraGrid.GridControl)
+                                       employees = CType(grid.DataSource, DataSet).Tables(0)
+                                       Dim link As LinkLabel = CType(Field(f, "NavBarControl1"), Control).Controls.OfType(Of LinkLabel)().First(Function(l) l.Text = "Leave Types")
+                                       Raise(link, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(link.Links(0)))
+                                       leaves = CType(grid.DataSource, DataSet).Tables(0)
+                                       Assert.Equal("Leave Types", CType(Field(f, "lblTitle"), Control).Text)
+                                   End Sub)
+        Assert.Equal(1, employees.Select("Employee = 'Meera Iyer' AND Code = 'M-1'").Length)
+        Assert.Equal(7D, CDec(leaves.Select("Leave = 'Sick Leave'")(0)("Maximum")))
+    End Sub
+
     ''' <summary>Runs control c's protected handler name (as the user's action raises it).</summary>
     Private Shared Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
         c.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})
