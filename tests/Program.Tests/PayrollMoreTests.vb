@@ -67,6 +67,21 @@ Public Class PayrollMoreTests
         Assert.Equal(7D, CDec(leaves.Select("Leave = 'Sick Leave'")(0)("Maximum")))
     End Sub
 
+    <Fact>
+    Public Sub PayrollSettingsAreSavedAndShownAgain()
+        Dim shownAgain As String = Nothing
+        PayrollGalleryTests.InMain(Sub(main)
+                                       Dim f As Form = OpenFromGallery(main, "Payroll Settings")
+                                       CType(Field(f, "txtCompanyName"), Control).Text = "Pay Co Works"
+                                       CType(Field(f, "chkPF"), CheckBox).Checked = True
+                                       CType(Field(f, "btnOK"), Button).PerformClick()
+                                       shownAgain = CType(Field(OpenFromGallery(main, "Payroll Settings"), "txtCompanyName"), Control).Text
+                                   End Sub)
+        Dim row As DataRow = db.Query("HomeCo", "SELECT fldDoPF FROM tblPayrollFeatures WHERE fldCompanyName = 'Pay Co Works'").Rows(0)
+        Assert.Equal("True", CStr(row(0)))
+        Assert.Equal("Pay Co Works", shownAgain)
+    End Sub
+
     ''' <summary>Runs control c's protected handler name (as the user's action raises it).</summary>
     Private Shared Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
         c.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})
