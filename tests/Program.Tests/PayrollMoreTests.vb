@@ -82,6 +82,18 @@ Public Class PayrollMoreTests
         Assert.Equal("Pay Co Works", shownAgain)
     End Sub
 
+    <Fact>
+    Public Sub TheListOfEmployeesShowsTheActiveEmployees()
+        db.Execute("HomeCo", "INSERT INTO EmployeeMaster (EmployeeID, FullName) VALUES ('K-1', 'Kiran Patil')", "INSERT INTO EmployeeMaster (EmployeeID, FullName, isActive) VALUES ('K-2', 'Kamal Joshi', 0)")
+        Dim list As DataTable = Nothing
+        PayrollGalleryTests.InMain(Sub(main)
+                                       Dim f As Form = OpenFromGallery(main, "List of Employees")
+                                       list = CType(CType(Field(f, "grd"), DevExpress.XtraGrid.GridControl).DataSource, DataTable)
+                                   End Sub)
+        Assert.Equal(1, list.Select("FullName = 'Kiran Patil' AND Code = 'K-1'").Length)
+        Assert.Empty(list.Select("FullName = 'Kamal Joshi'"))
+    End Sub
+
     ''' <summary>Runs control c's protected handler name (as the user's action raises it).</summary>
     Private Shared Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
         c.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})

@@ -1613,3 +1613,7 @@ ALTER TABLE LeaveMaster ADD MaxCarryForward decimal(18,2) NULL
 GO
 ALTER TABLE LeaveMaster ADD AddRate decimal(18,2) NULL
 GO
+-- The employee list (003 frmListOfEmployees, CS_PayrollProcess): the employees under the numeric
+-- employeeID the list selects by, then their code and the rest of EmployeeMaster.
+CREATE VIEW employees AS SELECT EmpID AS employeeID, EmployeeID AS Code, FullName, Title, CompID, JoinDate, ConfirmDate, RetireDate, LeftDate, BirthDate, Gender, MaritalStatus, BloodGroup, WorkStatus, Payment, ModeOfPayment, CategoryID, DeptID, DesignationID, GradeID, LocationID, WeeklyOffID, HSID, IsOverTime, isActive, Address, PermanentAddress, PhoneNo, EMailID, NoOfChildren, BankName, Branch, AccountNo, PANNo, PTaxNo, ESICNo, PFNo, PassportNumber, CountryOfIssue, PassportExpiryDate, VisaNumber, VisaExpiryDate, WorkPermitNumber, ContractStartDate, ContractExpiryDate, Remark FROM EmployeeMaster
+GO
