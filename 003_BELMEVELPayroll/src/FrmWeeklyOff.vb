@@ -28,6 +28,7 @@ Friend Class frmWeeklyOff
 
     Public Sub New()
         MyBase.New()
+        InitializeComponent()
     End Sub
 
 #End Region
@@ -35,7 +36,7 @@ Friend Class frmWeeklyOff
 #Region "IDataEntry Memebers"
 
     Public Function GetWindowID() As String Implements IWindowID.GetWindowID
-
+        Return BELMEVEL.WID.Payroll.Masters.WeeklyOff
     End Function
 
     Public Sub CancelEntry() Implements IDataEntry.CancelEntry
@@ -43,7 +44,7 @@ Friend Class frmWeeklyOff
     End Sub
 
     Public Sub CreateNew() Implements IDataEntry.CreateNew
-
+        EmptyFill()
     End Sub
 
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
@@ -59,7 +60,7 @@ Friend Class frmWeeklyOff
     End Sub
 
     Public Function Save() As Boolean Implements IDataEntry.Save
-
+        Return SaveData()
     End Function
 
     Public Function SaveAs() As Boolean Implements IDataEntry.SaveAs
@@ -95,8 +96,10 @@ Friend Class frmWeeklyOff
 
     End Sub
 
+    ''' <summary>A new weekly off: no name, no day chosen.</summary>
     Private Sub EmptyFill()
-
+        TxtName.Text = ""
+        ChkListDays.UnCheckAll()
     End Sub
 
     Private Sub RetrieveData()
@@ -107,9 +110,16 @@ Friend Class frmWeeklyOff
 
     End Sub
 
+    ''' <summary>
+    ''' Stores the weekly off under its name with the days chosen (WeeklyOff.Days, their names
+    ''' comma-separated); the screen goes on with a new one. Nothing is saved without a name.
+    ''' </summary>
     Private Function SaveData() As Boolean
-
-
+        If TxtName.Text.Trim() = "" Then Return False
+        Dim days As String = String.Join(",", ChkListDays.CheckedItems.Cast(Of Object)().Select(Function(d) CStr(d)))
+        PayrollQuery.Scalar("INSERT INTO WeeklyOff (DayName, Days) VALUES (@P0, @P1)", TxtName.Text.Trim(), days)
+        EmptyFill()
+        Return True
     End Function
 
     Private Sub SetWeeklyOffDetails()

@@ -94,6 +94,23 @@ Public Class PayrollMoreTests
         Assert.Empty(list.Select("FullName = 'Kamal Joshi'"))
     End Sub
 
+    <Fact>
+    Public Sub AWeeklyOffIsSavedWithItsDaysAndOfferedToTheEmployees()
+        Dim offered As Boolean
+        PayrollGalleryTests.InMain(Sub(main)
+                                       Dim f As Form = OpenFromGallery(main, "Masters", "Weekly Off")
+                                       CType(Field(f, "TxtName"), Control).Text = "Weekend"
+                                       Dim days As CheckedListBox = CType(Field(f, "ChkListDays"), CheckedListBox)
+                                       days.SetItemChecked(days.FindStringExact("Saturday"), True)
+                                       days.SetItemChecked(days.FindStringExact("Sunday"), True)
+                                       Press(f, Keys.Control Or Keys.A)
+                                       Dim woName As ComboBox = CType(Field(OpenFromGallery(main, "Masters", "Employee"), "cmbWOName"), ComboBox)
+                                       offered = woName.FindStringExact("Weekend") >= 0
+                                   End Sub)
+        Assert.Equal("Sunday,Saturday", CStr(db.Query("HomeCo", "SELECT Days FROM WeeklyOff WHERE DayName = 'Weekend'").Rows(0)(0)))
+        Assert.True(offered)
+    End Sub
+
     ''' <summary>Runs control c's protected handler name (as the user's action raises it).</summary>
     Private Shared Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
         c.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})
