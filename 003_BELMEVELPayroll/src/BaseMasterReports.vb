@@ -41,8 +41,14 @@ Partial Friend Class BaseMasterReports
         rptMaster = PayrollFactory.Instance.GetReport(0)
         grd.DataSource = rptMaster.GetReport()
     End Sub
+    ''' <summary>On an employee list, opens the focused employee's class history.</summary>
     Private Sub DrillDown()
         rptMaster = PayrollFactory.Instance.GetReport(0)
+        Dim employee As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If employee Is Nothing OrElse Not employee.Table.Columns.Contains("EmpID") Then Return
+        Dim f As New frmEmployeeClassDetails(CInt(employee("EmpID")), CStr(employee("Employee")))
+        f.MdiParent = Me.MdiParent
+        f.Show()
     End Sub
     Private Sub ShowExtraInformation()
 

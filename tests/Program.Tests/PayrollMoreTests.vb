@@ -111,6 +111,41 @@ Public Class PayrollMoreTests
         Assert.True(offered)
     End Sub
 
+    <Fact>
+    Public Sub TheEmployeeListAndTheLoanStatementDrillDownToClassHistoryAndRepayments()
+        db.Execute("HomeCo",
+            "INSERT INTO EmployeeMaster (EmployeeID, FullName) VALUES ('D-1', 'Dev Anand')",
+            "INSERT INTO EmployeeClass (Name) VALUES ('Grade A Staff')",
+            "INSERT INTO EmployeeClassDetails (EmpID, EmployeeClassID, ApplyFrom, BasicRate) SELECT e.EmpID, c.EmployeeClassID, '2026-01-01', 25000 FROM EmployeeMaster e, EmployeeClass c WHERE e.FullName = 'Dev Anand' AND c.Name = 'Grade A Staff'",
+            "INSERT INTO LoanMaster (LoanName) VALUES ('Festival Advance')",
+            "INSERT INTO EmployeeLoan (EmployeeID, LoanID, LoanAmount, NoOfInstallment, SanctionDate, TotalAmount) SELECT e.EmpID, l.LoanID, 2000, 2, '2026-03-01', 2000 FROM EmployeeMaster e, LoanMaster l WHERE e.FullName = 'Dev Anand' AND l.LoanName = 'Festival Advance'",
+            "INSERT INTO LoanRepaymentTbl (EmployeeLoanID, InstallmentNo, RepayDate, Amount) SELECT EmployeeLoanID, 1, '2026-04-01', 1000 FROM EmployeeLoan WHERE TotalAmount = 2000",
+            "INSERT INTO LoanRepaymentTbl (EmployeeLoanID, InstallmentNo, RepayDate, Amount) SELECT EmployeeLoanID, 2, '2026-05-01', 1000 FROM EmployeeLoan WHERE TotalAmount = 2000")
+        Dim classes As DataTable = Nothing, repayments As DataTable = Nothing
+        PayrollGalleryTests.InMain(Sub(main)
+                                       classes = DrillDown(main, OpenFromGallery(main, "Master Lists"), "Employee = 'Dev Anand'")
+                                       Dim statement As Form = OpenFromGallery(main, "Loan Repayment Statement")
+                                       CType(Field(statement, "dtEditStartDate"), DateTimePicker).Value = New Date(2026, 1, 1)
+                                       Press(statement, Keys.F5)
+                                       repayments = DrillDown(main, statement, "Loan = 'Festival Advance'")
+                                   End Sub)
+        Assert.Equal("Grade A Staff 25000", CStr(classes.Rows(0)("Class")) & " " & CDec(classes.Rows(0)("Basic Rate")).ToString("0"))
+        Assert.Equal(2, repayments.Rows.Count)
+    End Sub
+
+    ''' <summary>Double-clicks the row of report window f's grid that matches filter; the rows of the window it opens.</summary>
+    Private Shared Function DrillDown(ByVal main As MDIMain, ByVal f As Form, ByVal filter As String) As DataTable
+        Dim grid As DevExpress.XtraGrid.GridControl = CType(Field(f, "grd"), DevExpress.XtraGrid.GridControl)
+        Dim view As DevExpress.XtraGrid.Views.Grid.GridView = CType(Field(f, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
+        Dim rows As DataTable = CType(grid.DataSource, DataSet).Tables(0)
+        view.FocusedRowHandle = rows.Rows.IndexOf(rows.Select(filter)(0))
+        Dim before As Form() = main.MdiChildren
+        Raise(grid, "OnDoubleClick", EventArgs.Empty)
+        Dim details As Form = main.MdiChildren.Except(before).Single()
+        Dim source As Object = CType(Field(details, "grd"), DevExpress.XtraGrid.GridControl).DataSource
+        Return If(TypeOf source Is DataTable, CType(source, DataTable), Nothing)
+    End Function
+
     ''' <summary>Runs control c's protected handler name (as the user's action raises it).</summary>
     Private Shared Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
         c.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})

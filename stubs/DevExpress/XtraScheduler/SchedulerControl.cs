@@ -38,6 +38,13 @@ namespace DevExpress.XtraScheduler
             EditAppointment(hit == null ? null : (Appointment)hit.Tag);
         }
 
+        /// <summary>A click on the list's empty part is a click on the scheduler too (a ListView raises none).</summary>
+        protected override void OnMouseUp(MouseEventArgs e)
+        {
+            base.OnMouseUp(e);
+            if (e.Button == MouseButtons.Left && GetItemAt(e.X, e.Y) == null) OnClick(EventArgs.Empty);
+        }
+
         protected override void OnKeyDown(KeyEventArgs e)
         {
             base.OnKeyDown(e);
