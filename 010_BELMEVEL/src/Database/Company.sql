@@ -1365,6 +1365,33 @@ CREATE TABLE FBTCategory (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarch
 GO
 CREATE TABLE FBTCategoryRate (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, MasterID int NULL, AssesseeCategory nvarchar(255) NULL, ApplicableFrom nvarchar(50) NULL, EligiblePercentage nvarchar(50) NULL)
 GO
+-- w12: a ledger's credit limit and due days (013 frmCreditLimit, Ledger.CreditLimit/BillCreditPeriod) and the
+-- other values of the ledger screen its entity keeps (Ledger: bill-wise, cost centres, inventory values
+-- affected, tax numbers, bank account).
+ALTER TABLE LEDGER ADD CreditLimit decimal(18,4) NULL
+GO
+ALTER TABLE LEDGER ADD BillCreditPeriod int NULL
+GO
+ALTER TABLE LEDGER ADD IsBillwiseOn bit NULL
+GO
+ALTER TABLE LEDGER ADD IsCostCentresOn bit NULL
+GO
+ALTER TABLE LEDGER ADD AffectsStock bit NULL
+GO
+ALTER TABLE LEDGER ADD IncomeTaxNumber nvarchar(50) NULL
+GO
+ALTER TABLE LEDGER ADD SalesTaxNumber nvarchar(50) NULL
+GO
+ALTER TABLE LEDGER ADD VATTINNumber nvarchar(50) NULL
+GO
+ALTER TABLE LEDGER ADD BankDetails nvarchar(100) NULL
+GO
+-- w12: a customer's address (013 frmCustomerLedger; the fields of LedgerAddressDetail).
+ALTER TABLE LedgerAddressDetail ADD Company nvarchar(255) NULL, ContactPerson nvarchar(255) NULL, Address nvarchar(1000) NULL, City nvarchar(100) NULL, State nvarchar(100) NULL, PinCode nvarchar(20) NULL, Country nvarchar(100) NULL, BusinessPhone nvarchar(50) NULL, BusinessPhoneOptional nvarchar(50) NULL, MobileNo nvarchar(50) NULL, Fax nvarchar(50) NULL, EMail nvarchar(100) NULL, HomePhone nvarchar(50) NULL, HomePhone2 nvarchar(50) NULL
+GO
+-- w12: the discount (percent) of an item's rate in a price list (013 frmPriceList).
+ALTER TABLE Price_List_Item ADD Discount decimal(18,4) NULL
+GO
 -- w16 (001 reports R1-R23): the lists the report options dialogs fill (ledgers of a group, or all
 -- with -1; groups).
 CREATE PROCEDURE usp_RCP_DayBook_Get @iGroupID int AS
@@ -1598,6 +1625,31 @@ GO
 -- vouchers (InventoryAllocation) with their item, party, date and voucher type (VoucherTypes as
 -- the bridge writes them, else the company's VoucherType list).
 CREATE VIEW vw_BELMEVEL_SalesReportDatewise AS SELECT si.Name AS Stock_Item_Name, CAST(NULL AS nvarchar(255)) AS Stock_Group_Name, v.VoucherDate AS [Date], i.Quantity AS Quantity_Billed, i.Amount, i.Rate, MONTH(v.VoucherDate) AS [Month], YEAR(v.VoucherDate) AS [Year], l.Name AS Ledger_Name, v.VoucherNumber AS Voucher_No, COALESCE(t.Name, vt.Name) AS Voucher_Type_Name FROM InventoryAllocation i JOIN Vouchers v ON v.VouchersID = i.VouchersID LEFT JOIN VoucherTypes t ON t.VoucherTypesID = v.VoucherTypesID LEFT JOIN VoucherType vt ON vt.VoucherType_Id = v.VoucherTypesID LEFT JOIN tblStockItem si ON si.ID = i.StockItemsID LEFT JOIN LEDGER l ON l.ID = v.PartyLedgerID
+GO
+-- Contacts and customers (011 frmContacts, frmCustomersList) read [Address]: the addresses the ledger's
+-- address dialog keeps (013 frmAddress, LedgerAddressDetail: the fields as 013 LedgerAddressDetail names
+-- them), under their ledger's name; Letter is the name's first letter (the A-Z tabs).
+ALTER TABLE LedgerAddressDetail ADD AddressName nvarchar(255) NULL, JobTitle nvarchar(100) NULL, Department nvarchar(100) NULL, Anniversary datetime NULL, Birthday datetime NULL
+GO
+DROP TABLE [Address]
+GO
+CREATE VIEW [Address] AS SELECT d.LedgerAddressDetailID AS ID, l.Name, d.ContactPerson AS Contact_Person, d.JobTitle AS Job_Title, d.Department, d.Company, d.Address, d.Fax, d.City, d.PinCode AS Pin_Code, d.State, d.Country, d.BusinessPhone AS Phone, d.BusinessPhoneOptional AS Phone_2, d.MobileNo AS Mobile_Phone, d.AddressName AS Street, UPPER(SUBSTRING(l.Name, 1, 1)) AS Letter, d.HomePhone AS Home_Phone, d.HomePhone2 AS Home_Phone_2, d.Anniversary, d.Birthday, d.EMail FROM LedgerAddressDetail d JOIN LEDGER l ON l.ID = d.LedgerID
+GO
+-- Barcode labels (011 frmCustomize): the items as the label window's item columns name them
+-- (GetFieldCaption of its display fields ITEM.Part_No, ITEM.Name).
+ALTER PROCEDURE Smart_List_Barcode_GetItems AS SELECT Part_No AS [Part No], Name FROM ITEM
+GO
+-- w15 (012 the other voucher windows: stock, manufacturing and physical stock journals, POS, commission,
+-- excise, quick payments, additional cost, recurring vouchers): the item lines of a voucher without ledgers
+-- (007 StockLines: InventoryAllocation under ledger 0) keep their side, 1 for a destination / inward line.
+ALTER TABLE InventoryAllocation ADD IsDeemedPositive bit NULL
+GO
+-- A ledger's type (012 frmPOS: 0 normal, 1 bill-wise tax ledgers it creates under Duties & Taxes).
+ALTER TABLE LEDGER ADD LedgerType int NULL
+GO
+-- The POS payment options' tender kinds (012 frmPOSPaymentOptions.GetTenderTypeDataTable reads SALESTYPE): the
+-- tenders of 013's tender master (tblTender) with the ledger each tender is paid into.
+CREATE VIEW SALESTYPE AS SELECT ID AS SALESTYPECODE, Name AS SALESTYPEDESC, LedgerID FROM tblTender
 GO
 -- w18b (003 payroll, the rest): a leave type's encashment, carry-forward and half-day rules (frmLeave,
 -- names as 003 LeaveDataset's leave master).

@@ -13,7 +13,7 @@ Namespace UI
 
         Private WithEvents lvVouchers As New ListView With {.Dock = DockStyle.Fill, .View = View.List, .MultiSelect = False}
 
-        ''' <summary>Lists the company's voucher types (VoucherType rows), then the voucher list (by its name).</summary>
+        ''' <summary>Lists the company's voucher types (VoucherType rows), then the voucher list (by its name) and the voucher windows no type's kind opens.</summary>
         Public Sub New()
             Text = "Transactions"
             Controls.Add(lvVouchers)
@@ -21,12 +21,19 @@ Namespace UI
                 lvVouchers.Items.Add(New ListViewItem(CStr(row("Name"))) With {.Tag = row("VoucherType_Id")})
             Next
             lvVouchers.Items.Add(New ListViewItem(GetType(BELMEVEL.Transaction.frmEditVouchers).Name) With {.Tag = GetType(BELMEVEL.Transaction.frmEditVouchers)})
+            For Each name As String In WindowFactory.VoucherWindows
+                lvVouchers.Items.Add(New ListViewItem(name) With {.Tag = name})
+            Next
         End Sub
 
         ''' <summary>Opens the chosen voucher type's entry screen (double click or Enter).</summary>
         Private Sub lvVouchers_ItemActivate(ByVal sender As Object, ByVal e As EventArgs) Handles lvVouchers.ItemActivate
             If lvVouchers.SelectedItems.Count = 0 Then Exit Sub
             With lvVouchers.SelectedItems(0)
+                If TypeOf .Tag Is String Then
+                    WindowFactory.LoadVoucherWindow(.Text)
+                    Exit Sub
+                End If
                 If TypeOf .Tag Is Type Then
                     Dim f As Form = CType(Activator.CreateInstance(CType(.Tag, Type)), Form)
                     f.MdiParent = MdiParent
