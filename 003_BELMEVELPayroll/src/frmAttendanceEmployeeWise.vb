@@ -28,6 +28,8 @@ Partial Friend Class frmAttendanceEmployeeWise
     Dim companyHolidayStyle As DevExpress.Utils.AppearanceDefault
 
     Private emp As IEmployee
+    ''' <summary>The employee (EmpID) whose days the grid shows; 0 before one is chosen.</summary>
+    Private empID As Integer
     Private view As IEmployeeView
 
     'variable to store from and to dates for month
@@ -64,11 +66,12 @@ Partial Friend Class frmAttendanceEmployeeWise
 
 
     Public Sub New()
-
+        InitializeComponent()
     End Sub
 
-    Private Sub frmAttendanceEmployeeWise_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+    Private Sub frmAttendanceEmployeeWise_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        dtMonthYear.Value = Today
+        FillListBox()
     End Sub
 
     Private Sub GridView1_CustomColumnDisplayText(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.CustomColumnDisplayTextEventArgs)
@@ -96,12 +99,13 @@ Partial Friend Class frmAttendanceEmployeeWise
 
 #Region "Private Methods"
 
-    Private Sub lstEmp_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+    ''' <summary>Choosing an employee, or Show, lists the employee's days of the month.</summary>
+    Private Sub lstEmp_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstEmp.SelectedValueChanged
+        SetEmployee()
     End Sub
 
-    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        SetEmployee()
     End Sub
 
 
@@ -110,16 +114,16 @@ Partial Friend Class frmAttendanceEmployeeWise
     End Sub
 
 #Region " Navigation Bar Methods "
-    Private Sub NavBarSave_LinkClicked(ByVal sender As Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs)
-
+    Private Sub NavBarSave_LinkClicked(ByVal sender As Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavBarSave.LinkClicked
+        SaveData()
     End Sub
 
-    Private Sub NavBarClose_LinkClicked(ByVal sender As Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs)
-
+    Private Sub NavBarClose_LinkClicked(ByVal sender As Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavBarClose.LinkClicked
+        Me.Close()
     End Sub
 
-    Private Sub NavBarDelete_LinkClicked(ByVal sender As Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs)
-
+    Private Sub NavBarDelete_LinkClicked(ByVal sender As Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavBarDelete.LinkClicked
+        DeleteData()
     End Sub
 
     Private Sub NavBarExport_LinkClicked(ByVal sender As Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs)
@@ -144,11 +148,14 @@ Partial Friend Class frmAttendanceEmployeeWise
     End Function
 
     Private Sub SaveData()
-
+        If empID = 0 OrElse dt Is Nothing Then Return
+        SaveAttendance()
+        MessageBox.Show("Attendance saved.", Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
     Private Sub DeleteData()
-
+        If empID = 0 OrElse dt Is Nothing Then Return
+        If MessageBox.Show("Delete the attendance of " & lblEmployeeName.Text & " for the month?", Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then Delete()
     End Sub
 
     ''' <summary>
@@ -163,8 +170,11 @@ Partial Friend Class frmAttendanceEmployeeWise
 
 #Region " GridBind & Customization & SaveData Routines "
 
+    ''' <summary>The employees, by name (EmpID the value).</summary>
     Private Sub FillListBox()
-
+        lstEmp.DisplayMember = "FullName"
+        lstEmp.ValueMember = "EmpID"
+        lstEmp.DataSource = PayrollQuery.Table("SELECT EmpID, FullName FROM EmployeeMaster ORDER BY FullName")
     End Sub
 
     Private Sub StoreEmployeeClassDetails()
@@ -175,7 +185,30 @@ Partial Friend Class frmAttendanceEmployeeWise
     ''' Callers that leave out the argument pass False.
     ''' </summary>
     Private Sub SetDataTable(Optional ByVal StoreEmpClassDetails As Boolean = False)
-
+        ' A row per day of the month, with what is stored for the employee that day.
+        fromDate = New Date(dtMonthYear.Value.Year, dtMonthYear.Value.Month, 1)
+        toDate = fromDate.AddMonths(1).AddDays(-1)
+        iNoOfDaysInMonth = toDate.Day
+        dt = New DataTable()
+        dt.Columns.Add("Day")
+        dt.Columns.Add("Date", GetType(Date))
+        dt.Columns.Add(Absent, GetType(Boolean))
+        dt.Columns.Add(InTime)
+        dt.Columns.Add(OutTime)
+        dt.Columns.Add(UnitsProducedSold)
+        dt.Columns.Add(TotalWorkingHours)
+        Dim stored As DataTable = PayrollQuery.Table("SELECT a.Dated, a.RESULT, d.InTime, d.OutTime FROM D_Attendance_Daily a LEFT JOIN D_Attendance_Details d ON d.D_Attendance_DailyID = a.ID WHERE a.EMP_ID = @P0 AND a.Dated >= @P1 AND a.Dated <= @P2", empID, fromDate, toDate)
+        For day As Integer = 0 To iNoOfDaysInMonth - 1
+            Dim d As Date = fromDate.AddDays(day)
+            Dim dr As DataRow = dt.Rows.Add(d.DayOfWeek.ToString(), d, False)
+            For Each s As DataRow In stored.Rows
+                If CDate(s("Dated")).Date <> d Then Continue For
+                dr(Absent) = CDec(s("RESULT")) = 0
+                If Not IsDBNull(s("InTime")) Then dr(InTime) = CDate(s("InTime")).ToString("HH:mm")
+                If Not IsDBNull(s("OutTime")) Then dr(OutTime) = CDate(s("OutTime")).ToString("HH:mm")
+                If Not IsDBNull(s("InTime")) AndAlso Not IsDBNull(s("OutTime")) Then dr(TotalWorkingHours) = (CDate(s("OutTime")) - CDate(s("InTime"))).TotalHours.ToString("0.##")
+            Next
+        Next
     End Sub
 
     Private Function WeeklyOff(ByVal dayName As String, ByVal row As Integer) As Boolean
@@ -186,7 +219,7 @@ Partial Friend Class frmAttendanceEmployeeWise
 
 
     Private Sub UpdateDataSource()
-
+        grd.DataSource = dt
     End Sub
 
 
@@ -195,20 +228,41 @@ Partial Friend Class frmAttendanceEmployeeWise
     End Sub
 
 
+    ''' <summary>The employee chosen in the list, and his days of the month in the grid.</summary>
     Private Sub SetEmployee()
-
+        If lstEmp.SelectedValue Is Nothing OrElse TypeOf lstEmp.SelectedValue Is DataRowView Then Return
+        empID = CInt(lstEmp.SelectedValue)
+        lblEmployeeName.Text = lstEmp.Text
+        SetDataTable()
+        UpdateDataSource()
     End Sub
 
     Private Sub SetMarkType(ByVal dayName As String, ByRef mark As Integer, ByVal day As Integer)
 
     End Sub
 
+    ''' <summary>
+    ''' Stores each day of the grid (replacing the day's record kept before): absent unpaid, any other
+    ''' day paid in full; mark is the monthly attendance's index of AB (1) or P (0).
+    ''' </summary>
     Private Sub SaveAttendance()
-
+        Dim attendance As New Attendance()
+        For Each dr As DataRow In dt.Rows
+            Dim isAbsent As Boolean = Not IsDBNull(dr(Absent)) AndAlso CBool(dr(Absent))
+            Dim parentID As Object = PayrollQuery.Scalar("SELECT ID FROM D_Attendance_Daily WHERE EMP_ID = @P0 AND Dated = @P1", empID, CDate(dr("Date")))
+            If parentID IsNot Nothing Then attendance.DeleteAttendanceDetails(CInt(parentID))
+            attendance.InsertDailyAttendance(CDate(dr("Date")), empID, If(isAbsent, 0, 1), 0, False, If(isAbsent, 1, 0), 0, 0, False, False, 0, 0)
+            parentID = PayrollQuery.Scalar("SELECT ID FROM D_Attendance_Daily WHERE EMP_ID = @P0 AND Dated = @P1", empID, CDate(dr("Date")))
+            SaveAttendanceDetails(dr, If(isAbsent, 0, 1), If(isAbsent, 1, 0), CInt(parentID))
+        Next
     End Sub
 
+    ''' <summary>The day's in and out time (hh:mm), when both are entered.</summary>
     Private Sub SaveAttendanceDetails(ByVal dr As DataRow, ByVal result As Decimal, ByVal mark As Integer, ByVal parentID As Integer)
-
+        Dim inAt, outAt As TimeSpan
+        If Not TimeSpan.TryParse(dr(InTime).ToString(), inAt) OrElse Not TimeSpan.TryParse(dr(OutTime).ToString(), outAt) Then Return
+        Dim day As Date = CDate(dr("Date"))
+        Call New Attendance().InsertDailyAttendanceDetails(parentID, mark, day.Add(inAt), day.Add(outAt), False)
     End Sub
 
 
@@ -218,8 +272,11 @@ Partial Friend Class frmAttendanceEmployeeWise
     End Sub
 
 
+    ''' <summary>Removes the employee's attendance of the month.</summary>
     Private Sub Delete()
-
+        PayrollQuery.Scalar("DELETE FROM D_Attendance_Details WHERE D_Attendance_DailyID IN (SELECT ID FROM D_Attendance_Daily WHERE EMP_ID = @P0 AND Dated >= @P1 AND Dated <= @P2); DELETE FROM D_Attendance_Daily WHERE EMP_ID = @P0 AND Dated >= @P1 AND Dated <= @P2", empID, fromDate, toDate)
+        SetDataTable()
+        UpdateDataSource()
     End Sub
 
     Private Function IsValid() As Boolean

@@ -146,6 +146,28 @@ Public Class PayrollMoreTests
         Return If(TypeOf source Is DataTable, CType(source, DataTable), Nothing)
     End Function
 
+    <Fact>
+    Public Sub EmployeeWiseAttendanceStoresTheDaysAndTimesOfTheMonth()
+        db.Execute("HomeCo", "INSERT INTO EmployeeMaster (EmployeeID, FullName) VALUES ('W-1', 'Esha Rao')")
+        Dim empID As Integer = CInt(db.Query("HomeCo", "SELECT EmpID FROM EmployeeMaster WHERE FullName = 'Esha Rao'").Rows(0)(0))
+        PayrollGalleryTests.InMain(Sub(main)
+                                       Dim f As Form = OpenFromGallery(main, "Employee-wise Attendance")
+                                       CType(Field(f, "dtMonthYear"), DateTimePicker).Value = New Date(2026, 4, 1)
+                                       CType(Field(f, "lstEmp"), ListBox).SelectedValue = empID
+                                       Dim days As DataTable = CType(CType(Field(f, "grd"), DevExpress.XtraGrid.GridControl).DataSource, DataTable)
+                                       days.Rows(2)("Absent") = True
+                                       days.Rows(3)("In Time") = "09:00"
+                                       days.Rows(3)("Out Time") = "17:30"
+                                       Dim save As LinkLabel = CType(Field(f, "NavBarControl1"), Control).Controls.OfType(Of LinkLabel)().First(Function(l) l.Text = "Save")
+                                       Raise(save, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(save.Links(0)))
+                                   End Sub)
+        Dim month As DataRow = db.Query("HomeCo", "SELECT COUNT(*), SUM(RESULT) FROM D_Attendance_Daily WHERE EMP_ID = " & empID).Rows(0)
+        Assert.Equal("30 29", CStr(month(0)) & " " & CDec(month(1)).ToString("0"))
+        Dim times As DataRow = db.Query("HomeCo", "SELECT d.InTime, d.OutTime FROM D_Attendance_Details d JOIN D_Attendance_Daily a ON a.ID = d.D_Attendance_DailyID WHERE a.EMP_ID = " & empID).Rows(0)
+        Assert.Equal(New Date(2026, 4, 4, 9, 0, 0), CDate(times(0)))
+        Assert.Equal(New Date(2026, 4, 4, 17, 30, 0), CDate(times(1)))
+    End Sub
+
     ''' <summary>Runs control c's protected handler name (as the user's action raises it).</summary>
     Private Shared Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
         c.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})

@@ -1669,3 +1669,18 @@ GO
 -- employeeID the list selects by, then their code and the rest of EmployeeMaster.
 CREATE VIEW employees AS SELECT EmpID AS employeeID, EmployeeID AS Code, FullName, Title, CompID, JoinDate, ConfirmDate, RetireDate, LeftDate, BirthDate, Gender, MaritalStatus, BloodGroup, WorkStatus, Payment, ModeOfPayment, CategoryID, DeptID, DesignationID, GradeID, LocationID, WeeklyOffID, HSID, IsOverTime, isActive, Address, PermanentAddress, PhoneNo, EMailID, NoOfChildren, BankName, Branch, AccountNo, PANNo, PTaxNo, ESICNo, PFNo, PassportNumber, CountryOfIssue, PassportExpiryDate, VisaNumber, VisaExpiryDate, WorkPermitNumber, ContractStartDate, ContractExpiryDate, Remark FROM EmployeeMaster
 GO
+-- A day's in and out time of an employee (003 Attendance, the employee-wise attendance screen).
+CREATE PROCEDURE gen_ins_D_AttendanceDetails
+    @D_Attendance_DailyID int, @InTime datetime, @OutTime datetime, @IS_LOCKED bit
+AS
+BEGIN
+    INSERT INTO D_Attendance_Details (D_Attendance_DailyID, InTime, OutTime, IS_LOCKED) VALUES (@D_Attendance_DailyID, @InTime, @OutTime, @IS_LOCKED)
+END
+GO
+CREATE PROCEDURE gen_del_DailyAttendanceDetailsByDailyID
+    @D_Attendance_DailyID int
+AS
+BEGIN
+    DELETE FROM D_Attendance_Details WHERE D_Attendance_DailyID = @D_Attendance_DailyID
+END
+GO
