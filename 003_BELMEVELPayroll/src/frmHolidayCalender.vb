@@ -277,6 +277,8 @@ Public Class frmHolidayCalender
     ''' saved.
     ''' </summary>
     Private Sub CreateMode()
+        ' The number of days (read-only) is that of the one date selected.
+        txtNoOfDays.Text = "1"
         chkPaidHoliday.Enabled = True
         pnlEdit.Appearance.BackColor = Color.White
         chkPaidHoliday.Show()

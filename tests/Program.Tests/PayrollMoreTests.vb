@@ -40,7 +40,6 @@ Public Class PayrollMoreTests
                                        Raise(navigator, "OnDateSelected", New DateRangeEventArgs(day, day))
                                        Raise(CType(Field(f, "sControl"), Control), "OnClick", EventArgs.Empty)
                                        CType(Field(f, "txtHoliday"), Control).Text = "Independence Day"
-                                       CType(Field(f, "txtNoOfDays"), Control).Text = "1"
                                        CType(Field(f, "chkPaidHoliday"), CheckBox).Checked = True
                                        Press(f, Keys.Control Or Keys.S)
                                        Assert.Equal(1, CType(Field(f, "sControl"), ListView).Items.Count)
