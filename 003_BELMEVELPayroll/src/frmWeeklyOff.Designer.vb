@@ -22,7 +22,7 @@ Partial Class frmWeeklyOff
         Me.ChkListDays.Items.AddRange([Enum].GetNames(GetType(DayOfWeek)))
         Me.Panel1 = New System.Windows.Forms.Panel With {.Name = "Panel1", .Location = New System.Drawing.Point(7, 5), .Size = New System.Drawing.Size(290, 172)}
         Me.Panel1.Controls.AddRange(New System.Windows.Forms.Control() {Me.LblName, Me.TxtName, Me.LblDays, Me.ChkListDays})
-        Me.ClientSize = New System.Drawing.Size(304, 184)
+        Me.ClientSize = New System.Drawing.Size(560, 280)
         Me.Controls.Add(Me.Panel1)
         Me.Controls.SetChildIndex(Me.Panel1, 0)
         Me.Name = "frmWeeklyOff"
