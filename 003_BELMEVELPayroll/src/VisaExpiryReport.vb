@@ -39,8 +39,9 @@ Public Class VisaExpiryReport
         End Set
     End Property
 
+    ''' <summary>The report's one layout (a report window shows no rows for a report without one).</summary>
     Public Function GetViewsList() As System.Collections.IList Implements IReport.GetViewsList
-        Return Nothing
+        Return New String() {"Default"}
     End Function
 
     Public Function Name() As String Implements IReport.Name

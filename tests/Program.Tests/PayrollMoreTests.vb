@@ -167,6 +167,17 @@ Public Class PayrollMoreTests
         Assert.Equal(New Date(2026, 4, 4, 17, 30, 0), CDate(times(1)))
     End Sub
 
+    <Fact>
+    Public Sub TheVisaExpiryReportListsTheEmployeesVisasWhenItOpens()
+        db.Execute("HomeCo", "INSERT INTO EmployeeMaster (EmployeeID, FullName, VisaNumber, VisaExpiryDate) VALUES ('V-1', 'Omar Said', 'UAE-778', '2026-09-30')")
+        Dim visas As DataTable = Nothing
+        PayrollGalleryTests.InMain(Sub(main)
+                                       Dim f As Form = OpenFromGallery(main, "Visa Expiry")
+                                       visas = CType(CType(Field(f, "grd"), DevExpress.XtraGrid.GridControl).DataSource, DataSet).Tables(0)
+                                   End Sub)
+        Assert.Equal(New Date(2026, 9, 30), CDate(visas.Select("VisaNumber = 'UAE-778'")(0)("VisaExpiryDate")).Date)
+    End Sub
+
     ''' <summary>Runs control c's protected handler name (as the user's action raises it).</summary>
     Private Shared Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
         c.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})
