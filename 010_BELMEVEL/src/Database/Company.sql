@@ -1701,3 +1701,36 @@ CREATE TABLE tLedConDis_Trn (LedConDis_Id int IDENTITY(1,1) NOT NULL PRIMARY KEY
 GO
 CREATE TABLE belmeVelMst_Stock (ItemCode int NOT NULL PRIMARY KEY, SellingRate decimal(18,4) NULL, PurchaseRate decimal(18,4) NULL, SellingDiscount decimal(18,4) NULL, PurchaseDiscount decimal(18,4) NULL)
 GO
+-- w18b (003 payroll, the rest): a leave type's encashment, carry-forward and half-day rules (frmLeave,
+-- names as 003 LeaveDataset's leave master).
+ALTER TABLE LeaveMaster ADD Encashment bit NOT NULL DEFAULT 0
+GO
+ALTER TABLE LeaveMaster ADD CarryForward bit NOT NULL DEFAULT 0
+GO
+ALTER TABLE LeaveMaster ADD HalfDay bit NOT NULL DEFAULT 0
+GO
+ALTER TABLE LeaveMaster ADD MaxEncashment decimal(18,2) NULL
+GO
+ALTER TABLE LeaveMaster ADD MaxCarryForward decimal(18,2) NULL
+GO
+ALTER TABLE LeaveMaster ADD AddRate decimal(18,2) NULL
+GO
+-- The employee list (003 frmListOfEmployees, CS_PayrollProcess): the employees under the numeric
+-- employeeID the list selects by, then their code and the rest of EmployeeMaster.
+CREATE VIEW employees AS SELECT EmpID AS employeeID, EmployeeID AS Code, FullName, Title, CompID, JoinDate, ConfirmDate, RetireDate, LeftDate, BirthDate, Gender, MaritalStatus, BloodGroup, WorkStatus, Payment, ModeOfPayment, CategoryID, DeptID, DesignationID, GradeID, LocationID, WeeklyOffID, HSID, IsOverTime, isActive, Address, PermanentAddress, PhoneNo, EMailID, NoOfChildren, BankName, Branch, AccountNo, PANNo, PTaxNo, ESICNo, PFNo, PassportNumber, CountryOfIssue, PassportExpiryDate, VisaNumber, VisaExpiryDate, WorkPermitNumber, ContractStartDate, ContractExpiryDate, Remark FROM EmployeeMaster
+GO
+-- A day's in and out time of an employee (003 Attendance, the employee-wise attendance screen).
+CREATE PROCEDURE gen_ins_D_AttendanceDetails
+    @D_Attendance_DailyID int, @InTime datetime, @OutTime datetime, @IS_LOCKED bit
+AS
+BEGIN
+    INSERT INTO D_Attendance_Details (D_Attendance_DailyID, InTime, OutTime, IS_LOCKED) VALUES (@D_Attendance_DailyID, @InTime, @OutTime, @IS_LOCKED)
+END
+GO
+CREATE PROCEDURE gen_del_DailyAttendanceDetailsByDailyID
+    @D_Attendance_DailyID int
+AS
+BEGIN
+    DELETE FROM D_Attendance_Details WHERE D_Attendance_DailyID = @D_Attendance_DailyID
+END
+GO
