@@ -1,0 +1,104 @@
+Imports BELMEVEL.Reports.Collection.BalanceSheet
+
+''' <summary>
+''' The balance sheet window (R8, window WID.Reports.FinalAccounts.BalanceSheet, options dialog
+''' DlgCRBalanceSheet): the liabilities and the assets as at the options' end date, group by group
+''' (with their ledgers when Detailed), side by side (liabilities on the left unless the alignment is
+''' LeftAlign) or one under the other (ShowVertical, with each row's share of its side when ShowPercent),
+''' and the totals of both sides below (BalanceSheetMergeData).
+''' </summary>
+Public Class frmBalanceSheet
+    Inherits BaseReports
+    Implements BELMEVEL.IWindowID
+
+    Public DisplayOptions As ParamBalanceSheet
+    Public WithEvents grd As New GridExtensions.MyGridControl With {.Dock = DockStyle.Fill}
+    Friend WithEvents grdGT As New GridExtensions.MyGridControl With {.Dock = DockStyle.Bottom, .Height = 24}
+
+    Public Sub New()
+        Controls.Add(grd)
+        Controls.Add(grdGT)
+        ClientSize = New Size(640, 480)
+        Text = "Balance Sheet"
+    End Sub
+
+    Public Function GetWindowID() As String Implements BELMEVEL.IWindowID.GetWindowID
+        Return WID.Reports.FinalAccounts.BalanceSheet
+    End Function
+
+    Public Overrides Sub SetParam(Optional ByVal fileName As String = "")
+        SetParam(New ParamBalanceSheet With {.StartDate = New Date(Today.Year, 1, 1), .EndDate = Today, .Alignment = ParamBase.eAlignment.RightAlign})
+    End Sub
+
+    Public Overrides Sub SetParam(ByVal Options As Object)
+        MyBase.SetParam(Options)
+        DisplayOptions = CType(Options, ParamBalanceSheet)
+    End Sub
+
+    ''' <summary>The rows of a side: each group, then (Detailed) its ledgers indented.</summary>
+    Private Function SideRows(ByVal side As Column) As List(Of Row)
+        Dim rows As New List(Of Row)
+        For Each g As Row In side.Rows
+            rows.Add(g)
+            If DisplayOptions.Detailed Then rows.AddRange(g.Rows.Cast(Of Row)().Select(Function(l) New Row With {.Name = "    " & l.Name, .Amount = l.Amount}))
+        Next
+        Return rows
+    End Function
+
+    Public Overrides Sub UpdateReport()
+        Dim data As Data = New BalanceSheetMergeData With {.DisplayOptions = DisplayOptions}.DoWork()
+        Dim first As Column = If(Equals(DisplayOptions.Alignment, ParamBase.eAlignment.LeftAlign), data.Right, data.Left)
+        Dim second As Column = If(first Is data.Left, data.Right, data.Left)
+        Dim a As List(Of Row) = SideRows(first), b As List(Of Row) = SideRows(second)
+        grd.RowCount = 0
+        If DisplayOptions.ShowVertical Then
+            grd.ColCount = If(DisplayOptions.ShowPercent, 3, 2)
+            grd.RowCount = a.Count + b.Count + 2
+            Dim i As Integer = 1
+            For Each side As KeyValuePair(Of Column, List(Of Row)) In {New KeyValuePair(Of Column, List(Of Row))(first, a), New KeyValuePair(Of Column, List(Of Row))(second, b)}
+                grd.Alpha(i, 1) = side.Key.columnName
+                grd.Float(i, 2) = side.Key.Total
+                i += 1
+                For Each r As Row In side.Value
+                    grd.Alpha(i, 1) = "  " & r.Name
+                    grd.Float(i, 2) = r.Amount
+                    If DisplayOptions.ShowPercent AndAlso side.Key.Total <> 0 Then grd.Float(i, 3) = Math.Round(r.Amount * 100 / side.Key.Total, 2)
+                    i += 1
+                Next
+            Next
+            grd.Alpha(0, 1) = "Particulars"
+            grd.Alpha(0, 2) = "Amount"
+            If DisplayOptions.ShowPercent Then grd.Alpha(0, 3) = "%"
+        Else
+            grd.ColCount = 4
+            grd.RowCount = Math.Max(a.Count, b.Count)
+            For Each side As KeyValuePair(Of Integer, List(Of Row)) In {New KeyValuePair(Of Integer, List(Of Row))(1, a), New KeyValuePair(Of Integer, List(Of Row))(3, b)}
+                For i As Integer = 0 To side.Value.Count - 1
+                    grd.Alpha(i + 1, side.Key) = side.Value(i).Name
+                    grd.Float(i + 1, side.Key + 1) = side.Value(i).Amount
+                Next
+            Next
+            grd.Alpha(0, 1) = first.columnName
+            grd.Alpha(0, 3) = second.columnName
+            grd.Alpha(0, 2) = "Amount"
+            grd.Alpha(0, 4) = "Amount"
+            grd.ColWidth(3) = 200
+        End If
+        grd.ColWidth(1) = 200
+        grdGT.ColCount = 4
+        grdGT.RowCount = 1
+        grdGT.Alpha(0, 1) = "Total"
+        grdGT.Float(0, 2) = first.Total
+        grdGT.Alpha(0, 3) = "Total"
+        grdGT.Float(0, 4) = second.Total
+        Text = GetReportTitle()
+    End Sub
+
+    Public Overrides Function GetReportTitle() As String
+        Return "Balance Sheet"
+    End Function
+
+    Public Overrides Function GetGrids() As Syncfusion.Windows.Forms.Grid.GridControl()
+        Return New Syncfusion.Windows.Forms.Grid.GridControl() {grd, grdGT}
+    End Function
+End Class

@@ -1,0 +1,26 @@
+Imports BELMEVEL
+Imports BELMEVEL.Reports
+
+''' <summary>
+''' More of reports R1-R23 over ReportCo (see ReportsR1Tests for its vouchers). As at 31-Dec-2026:
+''' Capital Cr 50000, Cash Dr 21000, State Bank Dr 27000, Ravi Dr 8000, Furniture Dr 7000,
+''' Mehta Dr 4000 (a creditor paid in advance), Rent Dr 3000, Sales Cr 20000: profit 17000.
+''' </summary>
+Partial Public Class ReportsR1Tests
+
+    <Fact>
+    Public Sub R8BalanceSheetBalancesLiabilitiesAndProfitWithAssets()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("BalanceSheet")
+                     Customize(main, Sub(dlg)
+                                         Period(dlg, New Date(2026, 1, 1), New Date(2026, 12, 31))
+                                         CType(Field(dlg, "chkDetailed"), CheckBox).Checked = True
+                                     End Sub)
+                     Assert.Equal(New String() {"Capital Account 50000 Fixed Assets 7000", "Capital 50000 Furniture 7000", "Current Liabilities -4000 Current Assets 56000",
+                                                "Mehta Supplies -4000 Cash 21000", "Profit & Loss A/c 17000 Ravi Traders 8000", "State Bank 27000"},
+                                  Rows(Grid(report, "grd"), 1, 2, 3, 4).Select(Function(x) String.Join(" ", x.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries))).ToArray())
+                     Assert.Equal(63000D, Grid(report, "grdGT").Float(0, 2))
+                     Assert.Equal(63000D, Grid(report, "grdGT").Float(0, 4))
+                 End Sub)
+    End Sub
+End Class
