@@ -43,7 +43,7 @@ Imports BELMEVEL.ReportService
 
     End Sub
 
-    Public Sub UpdateControls(ByVal prop As Object)
+    Public Sub UpdateControls(ByVal prop As Object) Implements IReportCustomizeDialog.UpdateControls
 
         If TypeOf prop Is ParamStockSummary Then
             ' This local hides the field, so the controls are loaded from the argument and not
@@ -91,7 +91,7 @@ Imports BELMEVEL.ReportService
 
     End Sub
 
-    Public Sub UpdateReportParameters()
+    Public Sub UpdateReportParameters() Implements IReportCustomizeDialog.UpdateReportParameters
 
         Try
             With DisplayOptions

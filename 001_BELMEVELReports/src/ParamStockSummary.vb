@@ -327,28 +327,28 @@ Public Class ParamStockSummary : Inherits ReportOptionsBase : Implements IParamS
 
     Public AppStkItemName As StoreSingleValue
     Public Property AppearanceOfStockItemNames As Object
-    Public Property ConvertVoucherAlt As Object
-    Public Property DetClosingStock As Object
-    Public Property DetDr_CrDetails As Object
-    Public Property DetGoodInwards As Object
-    Public Property DetGoodOutwards As Object
-    Public Property DetOpeningStock As Object
-    Public Property DetQty As Object
-    Public Property DetRates As Object
-    Public Property DetValue As Object
-    Public Property FIFO As Object
+    Public Property ConvertVoucherAlt As ReportSetting = New ReportSetting
+    Public Property DetClosingStock As ReportSetting = New ReportSetting(True)
+    Public Property DetDr_CrDetails As ReportSetting = New ReportSetting
+    Public Property DetGoodInwards As ReportSetting = New ReportSetting(True)
+    Public Property DetGoodOutwards As ReportSetting = New ReportSetting(True)
+    Public Property DetOpeningStock As ReportSetting = New ReportSetting(True)
+    Public Property DetQty As ReportSetting = New ReportSetting(True)
+    Public Property DetRates As ReportSetting = New ReportSetting
+    Public Property DetValue As ReportSetting = New ReportSetting(True)
+    Public Property FIFO As ReportSetting = New ReportSetting
     Public Property Group As String
     Public Property IsAllItems As Boolean
     Public Property IsExpand As Boolean
     Public Property IsShowQty As Boolean
     Public Property IsSolved As Boolean
-    Public Property LIFOAvg As Object
-    Public Property LastIFOPeriodic As Object
-    Public Property ShowAsConsumption As Object
-    Public Property ShowHighLowBalances As Object
-    Public Property ShowInAltUnits As Object
-    Public Property ShowSummaryDetails As Object
-    Public Property ShowWtAvgDet As Object
+    Public Property LIFOAvg As ReportSetting = New ReportSetting
+    Public Property LastIFOPeriodic As ReportSetting = New ReportSetting
+    Public Property ShowAsConsumption As ReportSetting = New ReportSetting
+    Public Property ShowHighLowBalances As ReportSetting = New ReportSetting
+    Public Property ShowInAltUnits As ReportSetting = New ReportSetting
+    Public Property ShowSummaryDetails As ReportSetting = New ReportSetting
+    Public Property ShowWtAvgDet As ReportSetting = New ReportSetting
     Public Property Source As Object
     Public Property StockGroupID As Object
     Public Property UOMVOUCHER As Object

@@ -24,3 +24,26 @@ Partial Public Class ReportsR1Tests
                  End Sub)
     End Sub
 End Class
+
+''' <summary>
+''' The stock reports of R1-R23 over StockCo (see ReportsR24Tests for its items and vouchers). To
+''' 15-Dec-2026: Widget A 20 @ 40 + 10 @ 50 in, 4 out; Gadget B 10 @ 90 + 5 @ 100 in, 2 out.
+''' </summary>
+Partial Public Class ReportsR24Tests
+
+    <Fact>
+    Public Sub R22StockSummaryValuesTheClosingStockByTheChosenMethod()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("StockSummaryNew")
+                     Dim grd As Syncfusion.Windows.Forms.Grid.GridControl = CType(Field(report, "grd"), Syncfusion.Windows.Forms.Grid.GridControl)
+                     Dim gt As GridExtensions.MyGridControl = CType(Field(report, "grdGT"), GridExtensions.MyGridControl)
+                     Assert.Equal({"Gadget B 10 900 5 500 2", "Widget A 20 800 10 500 4"}, Rows(grd, 1, 2, 3, 4, 5, 6))
+                     ' Average cost: Widget A 26 @ 1300/30, Gadget B 13 @ 1400/15.
+                     Assert.Equal(2340D, Math.Round(CDec(gt.Float(0, 9)), 2))
+                     Customize(main, Sub(dlg) CType(Field(dlg, "cboValuation"), BELMEVEL.UI.Controls.AutoCompleteCombo).Text = "FIFO Cost")
+                     ' First in, first out: Widget A 16 @ 40 + 10 @ 50, Gadget B 8 @ 90 + 5 @ 100; outwards 160 + 180.
+                     Assert.Equal(2360D, CDec(gt.Float(0, 9)))
+                     Assert.Equal(340D, CDec(gt.Float(0, 7)))
+                 End Sub)
+    End Sub
+End Class

@@ -257,12 +257,13 @@ Public Module UtilityGlobals
     ''' order.
     ''' </summary>
     Public Function GetStockVouchers(ByVal criteria As String) As Reports.Collection.StockVoucherCollection
-        Dim sql As String = "SELECT StockItemID, ActualQty, Rate, Amount, TrackingNumber FROM StockVouchers"
+        Dim sql As String = "SELECT StockItemID, VoucherDate, ActualQty, Rate, Amount, TrackingNumber FROM StockVouchers"
         If Not String.IsNullOrEmpty(criteria) Then sql &= " WHERE " & criteria
         Dim result As New Reports.Collection.StockVoucherCollection
         For Each row As DataRow In cDBMisc.GetDataTableSQL(sql & " ORDER BY VoucherDate").Rows
             Dim sv As New Reports.Collection.StockVoucher
             sv.StockItemID = CInt(CheckNullDecimal(row("StockItemID")))
+            If Not IsDBNull(row("VoucherDate")) Then sv.VoucherDate = CDate(row("VoucherDate"))
             sv.ActualQty = CDec(CheckNullDecimal(row("ActualQty")))
             sv.Rate = CDec(CheckNullDecimal(row("Rate")))
             sv.Amount = CDec(CheckNullDecimal(row("Amount")))

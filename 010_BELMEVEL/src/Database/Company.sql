@@ -1599,3 +1599,12 @@ GO
 -- the bridge writes them, else the company's VoucherType list).
 CREATE VIEW vw_BELMEVEL_SalesReportDatewise AS SELECT si.Name AS Stock_Item_Name, CAST(NULL AS nvarchar(255)) AS Stock_Group_Name, v.VoucherDate AS [Date], i.Quantity AS Quantity_Billed, i.Amount, i.Rate, MONTH(v.VoucherDate) AS [Month], YEAR(v.VoucherDate) AS [Year], l.Name AS Ledger_Name, v.VoucherNumber AS Voucher_No, COALESCE(t.Name, vt.Name) AS Voucher_Type_Name FROM InventoryAllocation i JOIN Vouchers v ON v.VouchersID = i.VouchersID LEFT JOIN VoucherTypes t ON t.VoucherTypesID = v.VoucherTypesID LEFT JOIN VoucherType vt ON vt.VoucherType_Id = v.VoucherTypesID LEFT JOIN tblStockItem si ON si.ID = i.StockItemsID LEFT JOIN LEDGER l ON l.ID = v.PartyLedgerID
 GO
+-- w16b (001 reports R1-R23, stock summary): the stock movements the stock valuation works through
+-- (004 GetStockVouchers, ValuationMethodFactory): each item's opening balance (tblStockItem, dated
+-- before any voucher), then the stock lines of live vouchers, inward positive at their rate, outward
+-- negative (valued by the method).
+CREATE VIEW StockVouchers AS
+SELECT ID AS StockItemID, CAST('1900-01-01' AS datetime) AS VoucherDate, Openingbalance AS ActualQty, Openingrate AS Rate, Openingvalue AS Amount, CAST(NULL AS nvarchar(50)) AS TrackingNumber FROM tblStockItem WHERE Openingbalance <> 0
+UNION ALL
+SELECT StockItemsID, VoucherDate, Direction * Quantity, CASE WHEN Direction = 1 THEN Rate ELSE 0 END, CASE WHEN Direction = 1 THEN Amount ELSE 0 END, CAST(NULL AS nvarchar(50)) FROM StockVoucherLines WHERE Direction <> 0
+GO

@@ -1,10 +1,11 @@
 Namespace Reports.Collection
     ''' <summary>
-    ''' One stock movement of an item: its quantity (inward positive, outward negative), rate,
+    ''' One stock movement of an item: its date, quantity (inward positive, outward negative), rate,
     ''' amount and tracking number. A valuation method may override the rate it is valued at.
     ''' </summary>
     Public Class StockVoucher
         Public StockItemID As Integer
+        Public VoucherDate As Date
         Public ActualQty As Decimal
         Public Rate As Decimal
         Public Amount As Decimal
