@@ -103,6 +103,7 @@ Partial Class DlgCRVoucherRegister
         Me.AutoScaleDimensions = New System.Drawing.SizeF(5.0!, 13.0!)
         Me.ClientSize = New System.Drawing.Size(238, 256)
         Me.Name = "DlgCRVoucherRegister"
+        Me.Controls.Add(Me.TabControlExt2)
         Me.TabControlExt2.ResumeLayout(False)
         Me.TabPageExt1.ResumeLayout(False)
         Me.TabPageExt1.PerformLayout()

@@ -200,13 +200,23 @@ End Class
         Return Me.sWindowID
     End Function
 
+    ''' <summary>Lists the periodicities (day, week, month) and the company's voucher types (all types first) with the options' choices selected.</summary>
     Public Sub UpdateControls(ByVal prop As Object) Implements BELMEVEL.IReportCustomizeDialog.UpdateControls
 
         Me.DisplayOptions = CType(prop, ParamVoucherRegister)
+        cboPeriodicity.Items.Clear()
+        cboPeriodicity.Items.AddRange(New Object() {ENUM_PERIOD.Daily.ToString(), ENUM_PERIOD.Weekly.ToString(), ENUM_PERIOD.Monthly.ToString()})
+        cboPeriodicity.SelectedIndex = Math.Min(CInt(DisplayOptions.Period), 2)
+        Dim types As DataTable = New DBMisc().GetDataTableSQL("SELECT 0 AS ID, '<All Vouchers>' AS Name UNION ALL SELECT VoucherType_Id, Name FROM VoucherType ORDER BY ID")
+        cboVchType.BindDataWithSelect(types.DefaultView, "ID", "Name", True)
+        cboVchType.SelectedValue = DisplayOptions.VchType
 
     End Sub
 
     Public Sub UpdateReportParameters() Implements BELMEVEL.IReportCustomizeDialog.UpdateReportParameters
+        DisplayOptions.Period = CType(Math.Max(cboPeriodicity.SelectedIndex, 0), ENUM_PERIOD)
+        If cboVchType.SelectedValue IsNot Nothing Then DisplayOptions.VchType = CInt(cboVchType.SelectedValue)
+        DisplayOptions.VchTypeName = cboVchType.Text
     End Sub
 
 

@@ -194,10 +194,12 @@ Imports BELMEVEL.Reports.Pref
         grd.SuppressUpdateBindings = False
         grd.SuppressUpdateBindings = False
         grd.GroupsSquared = True
+        grd.Visible = True
     End Sub
 
+    ''' <summary>Opens the options dialog (DlgCRVoucherRegister: period, periodicity, voucher type); OK rebuilds the register.</summary>
     Private Sub ShowCustomize(ByVal eTab As eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements ICustomizable.ShowCustomize
-
+        ShowCustomize_Base(eTab, iUserTabIndex, DisplayOptions, selectControl)
     End Sub
 
 #End Region
@@ -211,6 +213,7 @@ Imports BELMEVEL.Reports.Pref
     ''' titled.
     ''' </summary>
     Public Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
+        If DisplayOptions Is Nothing Then SetParam(New ParamVoucherRegister With {.StartDate = New Date(Today.Year, 1, 1), .EndDate = Today, .Period = ENUM_PERIOD.Monthly})
         grd.ImportLayout(fileName)
         grd.ActivateCurrentCellBehavior = GridCellActivateAction.DblClickOnCell
 
@@ -226,10 +229,11 @@ Imports BELMEVEL.Reports.Pref
     Public Sub SetParam(ByVal Options As Object) Implements IReportForm.SetParam
         'Set the value of the Param.
         DisplayOptions = DirectCast(Options, ParamVoucherRegister)
+        MyBase.Options = Options
     End Sub
 
     Private Sub SetReportTitle()
-
+        Text = GetReportTitle()
     End Sub
 
     Private Sub frmVoucherRegister_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
@@ -242,13 +246,31 @@ Imports BELMEVEL.Reports.Pref
         End If
     End Sub
 
+    ''' <summary>The register (VoucherRegisterData): a row a day, week or month with the vouchers that stand and those cancelled, and the totals.</summary>
     Public Sub UpdateReport() Implements IReportForm.UpdateReport
-
+        Dim data As MainRow = CType(New VoucherRegisterData With {.DisplayOptions = DisplayOptions}.GetData(), MainRow)
+        Dim rows As MonthlyFundFlowRowCollection = CType(data.MonthlyFundFlowRows, MonthlyFundFlowRowCollection)
+        grd.ColCount = 3
+        grd.RowCount = rows.Count + 1
+        grd.Alpha(0, 1) = "Particulars"
+        grd.Alpha(0, 2) = "Total Vouchers"
+        grd.Alpha(0, 3) = "Cancelled"
+        grd.ColWidth(1) = 220
+        For i As Integer = 0 To rows.Count - 1
+            grd.Alpha(i + 1, 1) = rows(i).Particulars
+            grd.Float(i + 1, 2) = rows(i).TotalVouchers
+            grd.Float(i + 1, 3) = rows(i).Cancelled
+        Next
+        grd.Alpha(rows.Count + 1, 1) = "Grand Total"
+        grd.Float(rows.Count + 1, 2) = rows.Sum(Function(r) r.TotalVouchers)
+        grd.Float(rows.Count + 1, 3) = rows.Sum(Function(r) r.Cancelled)
+        SetReportTitle()
     End Sub
 
 #Region "Dead code will not be used."
 
     Public Function GetReportTitle() As String Implements IReportForm.GetReportTitle
+        Return "Voucher Register" & If(DisplayOptions Is Nothing OrElse DisplayOptions.VchType = 0, "", ": " & DisplayOptions.VchTypeName)
     End Function
 
     Public Function GetDateRange() As String Implements IReportForm.GetDateRange

@@ -23,6 +23,22 @@ Partial Public Class ReportsR1Tests
                      Assert.Equal(63000D, Grid(report, "grdGT").Float(0, 4))
                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub R13VoucherRegisterCountsTheVouchersOfATypeMonthByMonth()
+        db.Execute("ReportCo", "UPDATE Vouchers SET VoucherTypesID = 1 WHERE VoucherNumber LIKE 'P-%'")
+        WithMain(Sub(main)
+                     Dim report As Form = Open("VoucherRegister")
+                     Dim grd As GridExtensions.MyGridControl = Grid(report, "grd")
+                     Assert.Equal({"November 2026 1 0", "December 2026 4 0", "Grand Total 5 0"}, Rows(grd, 1, 2, 3).Skip(10))
+                     Customize(main, Sub(dlg)
+                                         Period(dlg, New Date(2026, 11, 1), New Date(2026, 12, 31))
+                                         CType(Field(dlg, "cboVchType"), BELMEVEL.UI.Controls.AutoCompleteCombo).SelectedIndex = 1
+                                     End Sub)
+                     Assert.Equal({"November 2026 1 0", "December 2026 1 0", "Grand Total 2 0"}, Rows(grd, 1, 2, 3))
+                     Assert.Equal("Voucher Register: Payment", report.Text)
+                 End Sub)
+    End Sub
 End Class
 
 ''' <summary>
