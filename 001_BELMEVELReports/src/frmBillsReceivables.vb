@@ -85,8 +85,10 @@ Partial Public Class frmBillsReceivables
 
     End Sub
 
+    ''' <summary>Clears the grid and makes its columns and captions.</summary>
     Private Sub ShowGrid()
-
+        grd.RowCount = 0
+        MakeColumn()
     End Sub
 
     ''' <summary>
@@ -185,24 +187,58 @@ Partial Public Class frmBillsReceivables
 #End Region
 
 #Region "Private Methods"
+    ''' <summary>
+    ''' Lists the pending bills of the options' ledger or group (GroupOutstandingNew) under the
+    ''' captions: each ledger's name, then its bills (date, reference, days since, amount, Dr or
+    ''' Cr) and its sub-total; the grand total goes to the totals grid.
+    ''' </summary>
     Private Sub PutData()
-
+        Dim data As Collection.OutStanding.OutStandingRow = CType(New GroupOutstandingNew With {.Options = DisplayOptions}.GetData(), Collection.OutStanding.OutStandingRow)
+        Dim datarow As Integer = 1
+        For Each ledger As IGrouping(Of String, Collection.OutStanding.VoucherRow) In data.VoucherRowDetail.Cast(Of Collection.OutStanding.VoucherRow)().GroupBy(Function(v) v.LedgerName)
+            datarow += 1
+            grd.RowCount = datarow
+            grd(datarow, ECOL.Date_Renamed).Text = ledger.Key
+            For Each v As Collection.OutStanding.VoucherRow In ledger
+                FillVoucherDetails(datarow, v)
+            Next
+            PutSubTotal(datarow, New Collection.OutStanding.OutStandingRow With {.SubPending = ledger.Sum(Function(v) v.Pending)})
+        Next
+        PutGrandTotal(data)
     End Sub
 
     Private Sub FillVoucherDetails(ByRef datarow As Integer, ByRef VchRow As Collection.OutStanding.VoucherRow, Optional ByVal bShowZeroAmountVoucher As Boolean = False)
-
+        datarow += 1
+        grd.RowCount = datarow
+        If VchRow.VoucherID <> 0 Then
+            grd(datarow, ECOL.ID).Text = VchRow.VoucherID.ToString()
+            grd(datarow, ECOL.Date_Renamed).Text = VchRow.BillDate.ToString(gDateFormat)
+            grd(datarow, ECOL.Total_Days).Text = VchRow.TotalDays.ToString()
+        End If
+        grd(datarow, ECOL.Ref_no).Text = VchRow.RefernceNo
+        grd.Float(datarow, ECOL.Vch_Amount) = Math.Abs(VchRow.Pending)
+        grd(datarow, ECOL.Vch_Nature).Text = If(VchRow.Pending >= 0, "Dr", "Cr")
     End Sub
+
 
     Private Sub PutOnAccountDetail(ByRef datarow As Integer, ByVal OSRow As Collection.OutStanding.OutStandingRow)
 
     End Sub
 
     Private Sub PutSubTotal(ByRef datarow As Integer, ByVal osrow As Collection.OutStanding.OutStandingRow)
-
+        datarow += 1
+        grd.RowCount = datarow
+        grd(datarow, ECOL.Vch_No).Text = "Sub Total"
+        grd.Float(datarow, ECOL.Vch_Amount) = Math.Abs(osrow.SubPending)
+        grd(datarow, ECOL.Vch_Nature).Text = If(osrow.SubPending >= 0, "Dr", "Cr")
     End Sub
 
     Private Sub PutGrandTotal(ByVal OSRow As Collection.OutStanding.OutStandingRow)
-
+        grdGT.ColCount = grd.ColCount
+        grdGT.RowCount = 1
+        grdGT(0, ECOL.Vch_No).Text = "Grand Total"
+        grdGT.Float(0, ECOL.Vch_Amount) = Math.Abs(OSRow.PendingTotal)
+        grdGT(0, ECOL.Vch_Nature).Text = If(OSRow.PendingTotal >= 0, "Dr", "Cr")
     End Sub
 
     Private Sub FillAgeCol(ByRef datarow As Integer, ByVal dtVchDate As Date, ByVal cAmount As Decimal, _
@@ -253,7 +289,9 @@ Partial Public Class frmBillsReceivables
 
     End Sub
 
+    ''' <summary>Opens the options dialog (DlgCRBillsReceivables, with the date the bills are drawn up to); OK rebuilds the report.</summary>
     Private Sub IReportForm_ShowCustomize(ByVal eTab As eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements IReportForm.ShowCustomize
+        ShowCustomize_Base(eTab, iUserTabIndex, DisplayOptions, selectControl)
     End Sub
 
     Public Sub CallLedgerInterestWithoutBillwise()
@@ -298,7 +336,7 @@ Partial Public Class frmBillsReceivables
     Public Overloads Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
         ' With no options supplied, a fresh ParamBillsReceivables is passed to the Object
         ' overload.
-        SetParam(New ParamBillsReceivables)
+        SetParam(New ParamBillsReceivables With {.GroupName = SQL.Group.DEBTORS, .IsBillsReceivables = True, .StartDate = New Date(Today.Year, 1, 1), .EndDate = Today, .strWindowID = "Bills_Receivable"})
     End Sub
 
     Public Overloads Sub SetParam(ByVal Options As Object) Implements IReportForm.SetParam
@@ -355,7 +393,7 @@ Partial Public Class frmBillsReceivables
     End Function
 
     Public Function GetGrids() As GridControl() Implements IReportForm.GetGrids
-        Return Nothing
+        Return New GridControl() {grd, grdGT}
     End Function
 #End Region
 

@@ -39,6 +39,20 @@ Partial Public Class ReportsR1Tests
                      Assert.Equal("Voucher Register: Payment", report.Text)
                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub R3BillsReceivableListsTheDebtorsPendingBills()
+        ' Bill INV-1: raised by the sales journal J-2 (20000), 12000 of it received by R-1.
+        db.Execute("ReportCo", "INSERT INTO BillAllocations (VouchersID, LedgerID, Name, BillType, Amount, BillDate) SELECT VouchersID, (SELECT ID FROM LEDGER WHERE Name = 'Ravi Traders'), 'INV-1', CASE WHEN VoucherNumber = 'J-2' THEN 2 ELSE 1 END, Amount, VoucherDate " &
+                   "FROM (SELECT v.VouchersID, v.VoucherNumber, v.VoucherDate, a.Amount FROM Vouchers v INNER JOIN AccountingAllocations a ON a.VouchersID = v.VouchersID AND a.LedgerID = (SELECT ID FROM LEDGER WHERE Name = 'Ravi Traders')) x " &
+                   "WHERE VoucherNumber IN ('J-2', 'R-1') AND NOT EXISTS (SELECT 1 FROM BillAllocations WHERE Name = 'INV-1')")
+        WithMain(Sub(main)
+                     Dim report As Form = Open("BillsReceivables")
+                     Assert.Equal({"Ravi Traders", "12/15/2026 INV-1 0 8000 Dr", "Sub Total 8000 Dr"}, Rows(Grid(report, "grd"), 4, 5, 7, 8, 9, 10).Skip(1).Select(Function(x) String.Join(" ", x.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries))))
+                     Customize(main, Sub(dlg) Period(dlg, New Date(2026, 1, 1), New Date(2026, 12, 14)))
+                     Assert.Equal(0D, Grid(report, "grdGT").Float(0, 9))
+                 End Sub)
+    End Sub
 End Class
 
 ''' <summary>

@@ -59,7 +59,7 @@ namespace Syncfusion.Windows.Forms.Grid
             CellRenderers["ComboBox"] = new GridCellComboBoxCellRenderer(this, new GridTextBoxCellModel(model));
             CellModels = new Dictionary<string, GridCellModelBase>(StringComparer.OrdinalIgnoreCase);
             // The built-in models the program asks for by name; a cell given one takes its cell type.
-            foreach (string type in new[] { "TextBox", "PushButton" }) CellModels[type + "CellModel"] = new GridCellModelBase(model) { CellType = type };
+            foreach (string type in new[] { "TextBox", "PushButton", "DateTime" }) CellModels[type + "CellModel"] = new GridCellModelBase(model) { CellType = type };
             vbar.Dock = DockStyle.Right; hbar.Dock = DockStyle.Bottom;
             vbar.Scroll += delegate { TopRowIndex = vbar.Value; };
             hbar.Scroll += delegate { LeftColIndex = hbar.Value; };
