@@ -99,6 +99,9 @@ Public Class BaseDlgReportCustomize
 
     ''' <summary>The dialog's own controls (its designer puts them on the form) go on the Options tab, which is made big enough to show them.</summary>
     Private Sub BaseDlgReportCustomize_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        ' Some dialogs' designers move the button strip out of sight (no dock, no size): it stays at the bottom.
+        PnlButtons.Dock = DockStyle.Bottom
+        PnlButtons.Height = Math.Max(PnlButtons.Height, 36)
         For Each c As Control In Controls.Cast(Of Control)().Where(Function(x) x IsNot BaseTabControl AndAlso x IsNot lblHeader AndAlso x IsNot PnlButtons).ToArray()
             c.Location = New Point(Math.Max(0, c.Left), Math.Max(0, c.Top))
             GridTab.Controls.Add(c)

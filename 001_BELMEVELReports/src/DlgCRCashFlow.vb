@@ -52,9 +52,15 @@ Imports Controls = BELMEVEL.UI.Controls
         Else
             Me.DisplayOptions = CType(prop, ParamCashFlow)
         End If
+        chkDetailed.Checked = DisplayOptions.ShowDetail
+        chkVertical.Checked = DisplayOptions.ShowVertical
+        chkPercent.Checked = DisplayOptions.ShowPercent
     End Sub
 
     Public Sub UpdateReportParameters() Implements IReportCustomizeDialog.UpdateReportParameters
+        DisplayOptions.ShowDetail = chkDetailed.Checked
+        DisplayOptions.ShowVertical = chkVertical.Checked
+        DisplayOptions.ShowPercent = chkPercent.Checked
     End Sub
 
 End Class

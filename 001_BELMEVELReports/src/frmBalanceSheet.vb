@@ -35,24 +35,31 @@ Public Class frmBalanceSheet
         DisplayOptions = CType(Options, ParamBalanceSheet)
     End Sub
 
-    ''' <summary>The rows of a side: each group, then (Detailed) its ledgers indented.</summary>
-    Private Function SideRows(ByVal side As Column) As List(Of Row)
-        Dim rows As New List(Of Row)
-        For Each g As Row In side.Rows
-            rows.Add(g)
-            If DisplayOptions.Detailed Then rows.AddRange(g.Rows.Cast(Of Row)().Select(Function(l) New Row With {.Name = "    " & l.Name, .Amount = l.Amount}))
-        Next
-        Return rows
-    End Function
-
     Public Overrides Sub UpdateReport()
         Dim data As Data = New BalanceSheetMergeData With {.DisplayOptions = DisplayOptions}.DoWork()
-        Dim first As Column = If(Equals(DisplayOptions.Alignment, ParamBase.eAlignment.LeftAlign), data.Right, data.Left)
-        Dim second As Column = If(first Is data.Left, data.Right, data.Left)
-        Dim a As List(Of Row) = SideRows(first), b As List(Of Row) = SideRows(second)
+        Dim liabilitiesFirst As Boolean = Not Equals(DisplayOptions.Alignment, ParamBase.eAlignment.LeftAlign)
+        ShowSides(grd, grdGT, If(liabilitiesFirst, data.Left, data.Right), If(liabilitiesFirst, data.Right, data.Left), DisplayOptions.Detailed, DisplayOptions.ShowVertical, DisplayOptions.ShowPercent)
+        Text = GetReportTitle()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the two sides of a statement (first, second) in grd, group by group (their ledgers
+    ''' indented when detailed), side by side or one under the other (vertical, each row's share of
+    ''' its side when percent), and each side's total in grdGT.
+    ''' </summary>
+    Friend Shared Sub ShowSides(ByVal grd As GridExtensions.MyGridControl, ByVal grdGT As GridExtensions.MyGridControl, ByVal first As Column, ByVal second As Column, ByVal detailed As Boolean, ByVal vertical As Boolean, ByVal percent As Boolean)
+        Dim sideRows As Func(Of Column, List(Of Row)) = Function(side)
+                                                             Dim rows As New List(Of Row)
+                                                             For Each g As Row In side.Rows
+                                                                 rows.Add(g)
+                                                                 If detailed Then rows.AddRange(g.Rows.Cast(Of Row)().Select(Function(l) New Row With {.Name = "    " & l.Name, .Amount = l.Amount}))
+                                                             Next
+                                                             Return rows
+                                                         End Function
+        Dim a As List(Of Row) = sideRows(first), b As List(Of Row) = sideRows(second)
         grd.RowCount = 0
-        If DisplayOptions.ShowVertical Then
-            grd.ColCount = If(DisplayOptions.ShowPercent, 3, 2)
+        If vertical Then
+            grd.ColCount = If(percent, 3, 2)
             grd.RowCount = a.Count + b.Count + 2
             Dim i As Integer = 1
             For Each side As KeyValuePair(Of Column, List(Of Row)) In {New KeyValuePair(Of Column, List(Of Row))(first, a), New KeyValuePair(Of Column, List(Of Row))(second, b)}
@@ -62,13 +69,13 @@ Public Class frmBalanceSheet
                 For Each r As Row In side.Value
                     grd.Alpha(i, 1) = "  " & r.Name
                     grd.Float(i, 2) = r.Amount
-                    If DisplayOptions.ShowPercent AndAlso side.Key.Total <> 0 Then grd.Float(i, 3) = Math.Round(r.Amount * 100 / side.Key.Total, 2)
+                    If percent AndAlso side.Key.Total <> 0 Then grd.Float(i, 3) = Math.Round(r.Amount * 100 / side.Key.Total, 2)
                     i += 1
                 Next
             Next
             grd.Alpha(0, 1) = "Particulars"
             grd.Alpha(0, 2) = "Amount"
-            If DisplayOptions.ShowPercent Then grd.Alpha(0, 3) = "%"
+            If percent Then grd.Alpha(0, 3) = "%"
         Else
             grd.ColCount = 4
             grd.RowCount = Math.Max(a.Count, b.Count)
@@ -91,7 +98,6 @@ Public Class frmBalanceSheet
         grdGT.Float(0, 2) = first.Total
         grdGT.Alpha(0, 3) = "Total"
         grdGT.Float(0, 4) = second.Total
-        Text = GetReportTitle()
     End Sub
 
     Public Overrides Function GetReportTitle() As String

@@ -48,11 +48,47 @@ Imports BELMEVEL
         End If
     End Sub
 
+    ''' <summary>
+    ''' Shows data: the receipts (Left) in the first two columns and the payments (Right) in the
+    ''' last two, each a row per group with its ledgers under it, and both sides' totals below.
+    ''' </summary>
     Private Sub ShowGridNew()
-
+        If data Is Nothing Then Return
+        grd.Dock = DockStyle.Fill
+        grdGT.Dock = DockStyle.Bottom
+        grdGT.Height = 24
+        grd.RowCount = 0
+        grd.ColCount = 4
+        grd.Alpha(0, 1) = data.Left.columnName
+        grd.Alpha(0, 2) = "Amount"
+        grd.Alpha(0, 3) = data.Right.columnName
+        grd.Alpha(0, 4) = "Amount"
+        grd.ColWidth(1) = 200
+        grd.ColWidth(3) = 200
+        Dim rowIndex As Integer = 0, level As Integer = 0
+        FillXmlData(rowIndex, 1, 0, 2, 0, data.Left.Rows, level)
+        rowIndex = 0
+        FillXmlData(rowIndex, 3, 0, 4, 0, data.Right.Rows, level)
+        grdGT.ColCount = 4
+        grdGT.RowCount = 1
+        grdGT.Alpha(0, 1) = "Total"
+        grdGT.Float(0, 2) = data.Left.Total
+        grdGT.Alpha(0, 3) = "Total"
+        grdGT.Float(0, 4) = data.Right.Total
     End Sub
-    Private Sub FillXmlData(ByRef rowIndex As Integer, ByVal nameCol As Integer, ByVal childAmountCol As Integer, ByVal amountCol As Integer, ByVal perCol As Integer, ByVal rows As BELMEVEL.Reports.Collection.BalanceSheet.RowCollection, ByRef level As Integer)
 
+    ''' <summary>Puts rows (and the rows under each, indented a level further) from rowIndex on, their names in nameCol and amounts in amountCol.</summary>
+    Private Sub FillXmlData(ByRef rowIndex As Integer, ByVal nameCol As Integer, ByVal childAmountCol As Integer, ByVal amountCol As Integer, ByVal perCol As Integer, ByVal rows As BELMEVEL.Reports.Collection.BalanceSheet.RowCollection, ByRef level As Integer)
+        If rows Is Nothing Then Return
+        For Each r As BELMEVEL.Reports.Collection.BalanceSheet.Row In rows
+            rowIndex += 1
+            If grd.RowCount < rowIndex Then grd.RowCount = rowIndex
+            grd.Alpha(rowIndex, nameCol) = Space(level * 4) & r.Name
+            grd.Float(rowIndex, amountCol) = r.Amount
+            level += 1
+            FillXmlData(rowIndex, nameCol, childAmountCol, amountCol, perCol, r.Rows, level)
+            level -= 1
+        Next
     End Sub
 #End Region
 #Region "Form_Event"
@@ -88,7 +124,7 @@ Imports BELMEVEL
     End Function
 
     Public Sub RefreshReport(ByVal sender As Object) Implements BELMEVEL.IReportForm.RefreshReport
-
+        UpdateReport()
     End Sub
 #End Region
     Private Sub BELMEVEL_ICustomizable_ShowCustomize(ByVal eTab As eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements BELMEVEL.ICustomizable.ShowCustomize
@@ -105,17 +141,34 @@ Imports BELMEVEL
     ''' fileName is not used; this overload only calls SetDataTable.
     ''' </summary>
     Public Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
+        If DisplayOptions Is Nothing Then SetParam(New ParamReceiptAndPayment With {.StartDate = New Date(Today.Year, 1, 1), .EndDate = Today})
         SetDataTable()
     End Sub
     Public Sub SetParam(ByVal Options As Object) Implements IReportForm.SetParam
+        DisplayOptions = CType(Options, ParamReceiptAndPayment)
+        MyBase.Options = Options
     End Sub
 
+    ''' <summary>
+    ''' The receipts and payments of the cash and bank accounts over the period (the cash flow's
+    ''' inflow and outflow, CashFlowMergeData), with the cash and bank balance at its start as the
+    ''' first receipt and at its end as the last payment.
+    ''' </summary>
     Public Sub UpdateReport() Implements IReportForm.UpdateReport
-
+        data = New CashFlowMergeData With {.DisplayOptions = New ParamCashFlow With {.StartDate = DisplayOptions.StartDate, .EndDate = DisplayOptions.EndDate}}.DoWork()
+        data.Left.columnName = "Receipts"
+        data.Right.columnName = "Payments"
+        Dim opening As Decimal = CashFlowMergeData.GetCashBankBalance(DisplayOptions.StartDate)
+        Dim closing As Decimal = CashFlowMergeData.GetCashBankBalance(DisplayOptions.EndDate.AddDays(1))
+        data.Left.Rows.Insert(0, New BELMEVEL.Reports.Collection.BalanceSheet.Row With {.Name = "Opening Balance", .Amount = opening})
+        data.Left.Total += opening
+        data.Right.Rows.Add(New BELMEVEL.Reports.Collection.BalanceSheet.Row With {.Name = "Closing Balance", .Amount = closing})
+        data.Right.Total += closing
+        ShowGridNew()
     End Sub
 
     Public Function GetDateRange() As String Implements IReportForm.GetDateRange
-        Return ""
+        Return MyBase.GetDateRange()
     End Function
 
     Public Function GetGridMergeOrder() As Boolean() Implements IReportForm.GetGridMergeOrder

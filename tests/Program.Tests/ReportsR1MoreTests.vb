@@ -53,6 +53,29 @@ Partial Public Class ReportsR1Tests
                      Assert.Equal(0D, Grid(report, "grdGT").Float(0, 9))
                  End Sub)
     End Sub
+    ''' <summary>The rows of the report's grid, their cells' texts joined by single blanks.</summary>
+    Private Shared Function Lines(ByVal report As Form, ByVal ParamArray cols() As Integer) As String()
+        Return Rows(Grid(report, "grd"), cols).Select(Function(x) String.Join(" ", x.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries))).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub R11CashFlowAndReceiptsAndPaymentsTakeTheCashAndBankLines()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("CashFlow")
+                     Assert.Equal({"Sundry Debtors 12000 Fixed Assets 7000", "Ravi Traders 12000 Furniture 7000", "Indirect Expenses 3000", "Rent 3000", "Sundry Creditors 4000", "Mehta Supplies 4000"}, Lines(report, 1, 2, 3, 4))
+                     Assert.Equal(-2000D, Grid(report, "grdGT").Float(1, 2))
+                     Customize(main, Sub(dlg)
+                                         Period(dlg, New Date(2026, 12, 1), New Date(2026, 12, 31))
+                                         CType(Field(dlg, "chkDetailed"), CheckBox).Checked = False
+                                     End Sub)
+                     Assert.Equal({"Sundry Debtors 12000 Fixed Assets 7000", "Indirect Expenses 3000"}, Lines(report, 1, 2, 3, 4))
+                     report = Open("ReceiptAndPayment")
+                     Customize(main, Sub(dlg) Period(dlg, New Date(2026, 12, 1), New Date(2026, 12, 31)))
+                     ' Cash 50000 less 4000 paid to Mehta in November; at the end 21000 cash and 27000 in the bank.
+                     Assert.Equal({"Opening Balance 46000 Fixed Assets 7000", "Sundry Debtors 12000 Furniture 7000", "Ravi Traders 12000 Indirect Expenses 3000", "Rent 3000", "Closing Balance 48000"}, Lines(report, 1, 2, 3, 4))
+                     Assert.Equal(58000D, Grid(report, "grdGT").Float(0, 4))
+                 End Sub)
+    End Sub
 End Class
 
 ''' <summary>
