@@ -37,6 +37,12 @@ Partial Public Class frmFundFlow
         Me.pnlGridContainer.Name = "pnlGridContainer"
         Me.pnlGridContainer.Size = New System.Drawing.Size(448, 168)
         Me.pnlGridContainer.TabIndex = 0
+        Me.pnlGridContainer.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.grd.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.grdGT.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.grdGT.Height = 24
+        Me.pnlGridContainer.Controls.Add(Me.grd)
+        Me.pnlGridContainer.Controls.Add(Me.grdGT)
         '
         'grd
         '

@@ -414,9 +414,7 @@ Partial Public Class frmFundFlow
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub RefreshReport(ByVal sender As Object) Implements IReportForm.RefreshReport
-       
-
-
+        UpdateReport()
     End Sub
 
 #End Region
@@ -424,9 +422,11 @@ Partial Public Class frmFundFlow
 #Region "IReportForm Members"
 
 
+    ''' <summary>
+    ''' Opens the options dialog (DlgCRFundFlow, with the period); OK rebuilds the report.
+    ''' </summary>
     Private Sub ShowCustomize(ByVal eTab As BELMEVEL.eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements ICustomizable.ShowCustomize
-
-
+        ShowCustomize_Base(eTab, iUserTabIndex, DisplayOptions, selectControl)
     End Sub
 
     Private dicFlow As Hashtable
@@ -471,18 +471,19 @@ Partial Public Class frmFundFlow
     ''' </summary>
     ''' <param name="fileName"></param>
     ''' <remarks></remarks>
-    Public Sub SetParam(Optional ByVal fileName As String = "")
-
+    Public Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
+        SetParam(New ParamFundFlow With {.StartDate = New Date(Today.Year, 1, 1), .EndDate = Today, .ShowDetail = True})
     End Sub
     ''' <summary>
     ''' Sets the Params from a given Options Object Passed
     ''' </summary>
     ''' <param name="Options"></param>
     ''' <remarks></remarks>
-    Public Sub SetParam(ByVal Options As Object)
+    Public Sub SetParam(ByVal Options As Object) Implements IReportForm.SetParam
         ' CType throws InvalidCastException if Options is any other type. Passing Nothing succeeds
         ' and leaves DisplayOptions as Nothing.
         DisplayOptions = CType(Options, ParamFundFlow)
+        MyBase.Options = Options
 
     End Sub
 
@@ -515,8 +516,13 @@ Partial Public Class frmFundFlow
     Public Sub ResizeToFit() Implements IReportForm.ResizeToFit
 
     End Sub
+    ''' <summary>
+    ''' The sources and applications of funds (FundFlowData), side by side (vertical when the options say so), with their totals.
+    ''' </summary>
     Public Sub UpdateReport() Implements IReportForm.UpdateReport
-       
+        data = CType(New FundFlowData With {.DisplayOptions = DisplayOptions}.GetData(), Reports.Collection.BalanceSheet.Data)
+        frmBalanceSheet.ShowSides(grd, grdGT, data.Left, data.Right, DisplayOptions.ShowDetail, DisplayOptions.ShowVertical, DisplayOptions.ShowPercent)
+        Text = GetReportTitle()
     End Sub
 
     ''' <summary>
@@ -525,6 +531,7 @@ Partial Public Class frmFundFlow
     ''' <returns>String - Report Title</returns>
     ''' <remarks></remarks>
     Public Function GetReportTitle() As String Implements IReportForm.GetReportTitle
+        Return "Fund Flow"
     End Function 'GetReportTitle
 
     ''' <summary>
@@ -533,6 +540,7 @@ Partial Public Class frmFundFlow
     ''' <returns>String - Date Range</returns>
     ''' <remarks></remarks>
     Public Function GetDateRange() As String Implements IReportForm.GetDateRange
+        Return MyBase.GetDateRange()
     End Function 'GetDateRange
 
 
@@ -555,7 +563,7 @@ Partial Public Class frmFundFlow
     ''' <remarks></remarks>
     Public Function GetGrids() As Syncfusion.Windows.Forms.Grid.GridControl() Implements IReportForm.GetGrids
         ' In VB the bound is the upper index, so grids(1) has two slots, indices 0 and 1.
-        Dim grids(1) As Syncfusion.Windows.Forms.Grid.GridControl
+        Dim grids() As Syncfusion.Windows.Forms.Grid.GridControl = {grd, grdGT}
         Return grids
     End Function 'GetGrids
 

@@ -76,6 +76,17 @@ Partial Public Class ReportsR1Tests
                      Assert.Equal(58000D, Grid(report, "grdGT").Float(0, 4))
                  End Sub)
     End Sub
+    <Fact>
+    Public Sub R11FundFlowSetsTheProfitAndLongTermMovesAgainstTheWorkingCapital()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("FundFlow")
+                     ' 2026: profit 17000; furniture bought 7000; working capital from 50000 (cash) to 60000 (56000 current assets, Mehta 4000 paid in advance).
+                     Assert.Equal({"Nett Profit 17000 Fixed Assets 7000", "Furniture 7000", "Increase in Working Capital 10000"}, Lines(report, 1, 2, 3, 4))
+                     Assert.Equal(17000D, Grid(report, "grdGT").Float(0, 4))
+                     Customize(main, Sub(dlg) Period(dlg, New Date(2025, 12, 1), New Date(2025, 12, 31)))
+                     Assert.Equal({"Capital Account 50000 Increase in Working Capital 50000", "Capital 50000"}, Lines(report, 1, 2, 3, 4))
+                 End Sub)
+    End Sub
 End Class
 
 ''' <summary>
