@@ -45,12 +45,17 @@ Option Strict Off
 	Public Sub UpdateControls(ByVal prop As Object) Implements BELMEVEL.IReportCustomizeDialog.UpdateControls
 		' Does report need any customization updates?
 		If TypeOf prop Is ParamRatioAnalysis Then
+			DisplayOptions = CType(prop, ParamRatioAnalysis)
+			chkDetailed.Checked = DisplayOptions.ShowExplanation
+			chkVertical.Checked = DisplayOptions.ShowVertical
 		End If
 	End Sub
 
 	Public Sub UpdateReportParameters() Implements BELMEVEL.IReportCustomizeDialog.UpdateReportParameters
 		If TypeOf ctlSelectedParamControl Is ParamRatioAnalysis Then
 		End If
+		DisplayOptions.ShowExplanation = chkDetailed.Checked
+		DisplayOptions.ShowVertical = chkVertical.Checked
 	End Sub
 #End Region
 

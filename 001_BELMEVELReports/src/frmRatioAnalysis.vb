@@ -62,28 +62,92 @@ Public Class frmRatioAnalysis
 
     End Sub
 
+    ''' <summary>
+    ''' The principal groups and the principal ratios, under their headings.
+    ''' </summary>
     Private Sub ShowGrid()
-
+        GetGroupDetail()
+        MakeColumns()
+        Dim datarow As Integer = FillGroups()
+        FillRatios(datarow)
     End Sub
 
     Private Sub MakeColumns()
-
+        grd.RowCount = 0
+        grd.ColCount = 3
+        grd.Alpha(0, 1) = "Particulars"
+        grd.Alpha(0, 2) = "Value"
+        grd.Alpha(0, 3) = "Explanation"
+        grd.ColWidth(1) = 220
+        grd.ColWidth(2) = 120
+        grd.ColWidth(3) = 260
+        grd.Cols(3).Hidden = Not DisplayOptions.ShowExplanation
     End Sub
 
     Private Sub PutColorLine()
     End Sub
 
+    ''' <summary>
+    ''' Puts the principal groups' figures from datarow 1 on; returns the last row filled.
+    ''' </summary>
     Private Function FillGroups() As Integer
-
+        Dim datarow As Integer = 0
+        FillGroupData(Nothing, "Principal Groups", "", 0, datarow, Nothing)
+        For Each g As Object() In New Object() {
+            New Object() {"Working Capital", cWorkingCapital, "Current Assets less Current Liabilities"},
+            New Object() {"Cash-in-hand", Total(Group.ePositonIndex.Cashinhand), ""},
+            New Object() {"Bank Accounts", Total(Group.ePositonIndex.BankSubs), ""},
+            New Object() {"Bank OD A/c", -Total(Group.ePositonIndex.BankODAccount), ""},
+            New Object() {"Sundry Debtors", Total(Group.ePositonIndex.SundryDebtors), "due as at the end date"},
+            New Object() {"Sundry Creditors", -Total(Group.ePositonIndex.SundryCreditors), "due as at the end date"},
+            New Object() {"Sales Accounts", cSales, ""},
+            New Object() {"Purchase Accounts", Total(Group.ePositonIndex.PurchaseAccounts), ""},
+            New Object() {"Stock-in-hand", Total(Group.ePositonIndex.StockInHand), ""},
+            New Object() {"Nett Profit", cNett, ""},
+            New Object() {"Wkg. Capital Turnover", IsNotZero(cWorkingCapital, cSales), "Sales Accounts / Working Capital"}}
+            FillGroupData(Nothing, CStr(g(0)), "", CDec(g(1)), datarow, CStr(g(2)))
+        Next
+        Return datarow
     End Function
 
+    ''' <summary>
+    ''' Puts the principal ratios after datarow; returns the last row filled.
+    ''' </summary>
     Private Function FillRatios(ByVal datarow As Integer) As Integer
+        Dim capital As Decimal = -Total(Group.ePositonIndex.CapitalAccount) + cNett
+        datarow += 1
+        FillRatioData("Principal Ratios", "", 0, datarow, Nothing)
+        FillRatioData("Current Ratio", ":1", IsNotZero(cLiability, cAssets), datarow, "Current Assets : Current Liabilities")
+        FillRatioData("Quick Ratio", ":1", IsNotZero(cLiability, cAssets - Total(Group.ePositonIndex.StockInHand)), datarow, "(Current Assets - Stock-in-hand) : Current Liabilities")
+        FillRatioData("Debt/Equity Ratio", ":1", IsNotZero(capital, -Total(Group.ePositonIndex.LoansLiability)), datarow, "Loans (Liability) : (Capital Account + Nett Profit)")
+        FillRatioData("Gross Profit %", "%", IsNotZero(cSales, cGross) * 100, datarow, "Gross Profit / Sales Accounts")
+        FillRatioData("Nett Profit %", "%", IsNotZero(cSales, cNett) * 100, datarow, "Nett Profit / Sales Accounts")
+        FillRatioData("Return on Investment %", "%", IsNotZero(capital, cNett) * 100, datarow, "Nett Profit / (Capital Account + Nett Profit)")
+        FillRatioData("Return on Wkg. Capital %", "%", IsNotZero(cWorkingCapital, cNett) * 100, datarow, "Nett Profit / Working Capital")
+        FillRatioData("Recv. Turnover in days", "days", IsNotZero(cSales, Total(Group.ePositonIndex.SundryDebtors)) * CDec((DisplayOptions.EndDate - DisplayOptions.StartDate).TotalDays + 1), datarow, "Sundry Debtors / Sales Accounts * days of the period")
+        Return datarow
     End Function
 
+    ''' <summary>
+    ''' A ratio's row: its name, its value rounded to two places with its unit (cCalAction: ":1", "%", "days"), its explanation.
+    ''' </summary>
     Private Sub FillRatioData(ByVal svalue As String, ByVal cCalAction As String, ByVal cAmount As Decimal, ByRef datarow As Integer, ByVal sExtraData As String)
+        datarow += 1
+        If grd.RowCount < datarow Then grd.RowCount = datarow
+        grd.Alpha(datarow, 1) = svalue
+        If cCalAction <> "" Then grd.Alpha(datarow, 2) = Math.Round(cAmount, 2).ToString("0.00") & " " & cCalAction
+        grd.Alpha(datarow, 3) = sExtraData
     End Sub
 
+    ''' <summary>
+    ''' A group's row: its name, its amount (none for a heading, whose sExtraData is Nothing), its explanation.
+    ''' </summary>
     Private Sub FillGroupData(ByVal sNameStyle As GridExtensions.Formatting, ByVal svalue As String, ByVal sCalAction As String, ByVal cAmount As Decimal, ByRef datarow As Integer, ByVal sExtraData As String)
+        datarow += 1
+        If grd.RowCount < datarow Then grd.RowCount = datarow
+        grd.Alpha(datarow, 1) = svalue
+        If sExtraData IsNot Nothing Then grd.Float(datarow, 2) = Math.Round(cAmount, 2)
+        grd.Alpha(datarow, 3) = sExtraData
     End Sub
 
     ''' <summary>
@@ -104,7 +168,40 @@ Public Class frmRatioAnalysis
     Private Sub GetTotalAmount()
     End Sub
 
+    ''' <summary>
+    ''' Each group's figure, with those of the groups under it (dicGroupTotal, by group ID: the balance
+    ''' at the end date for assets and liabilities, the period's amount for incomes and expenses, debit
+    ''' positive), and the totals the ratios take: current assets and liabilities, working capital,
+    ''' sales, gross and nett profit.
+    ''' </summary>
     Private Function GetGroupDetail() As ADODB.Recordset
+        dicGroupTotal = New Hashtable
+        Dim groups As DataTable = New DBMisc().GetDataTableSQL("SELECT GroupID, ParentID, Nature FROM [Group]")
+        Dim dt As DataTable = New DBMisc().GetDataTableSQL(
+            "SELECT l.ParentID, SUM(CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END) AS Closing, " &
+            "SUM(CASE WHEN v.VoucherDate >= @p0 THEN (CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END) ELSE 0 END) AS Period " &
+            "FROM AccountingAllocations a INNER JOIN Vouchers v ON v.VouchersID = a.VouchersID INNER JOIN LEDGER l ON l.ID = a.LedgerID " &
+            "WHERE v.IsCancelled = 0 AND v.IsOptional = 0 AND v.VoucherDate <= @p1 GROUP BY l.ParentID", DisplayOptions.StartDate, DisplayOptions.EndDate)
+        For Each r As DataRow In dt.Rows
+            Dim g As DataRow = groups.Select("GroupID = " & CInt(r("ParentID"))).FirstOrDefault()
+            While g IsNot Nothing
+                Dim income As Boolean = Not IsDBNull(g("Nature")) AndAlso (CInt(g("Nature")) = 2 OrElse CInt(g("Nature")) = 3)
+                dicGroupTotal(CInt(g("GroupID"))) = CDec(If(dicGroupTotal(CInt(g("GroupID"))), 0D)) + CDec(r(If(income, "Period", "Closing")))
+                g = If(CInt(g("ParentID")) = 0, Nothing, groups.Select("GroupID = " & CInt(g("ParentID"))).FirstOrDefault())
+            End While
+        Next
+        cAssets = Total(Group.ePositonIndex.CurrentAssets)
+        cLiability = -Total(Group.ePositonIndex.CurrentLiabilities)
+        cWorkingCapital = cAssets - cLiability
+        cSales = -Total(Group.ePositonIndex.SalesAccounts)
+        cGross = cSales - Total(Group.ePositonIndex.DirectIncomes) - Total(Group.ePositonIndex.PurchaseAccounts) - Total(Group.ePositonIndex.DirectExpenses)
+        cNett = cGross - Total(Group.ePositonIndex.IndirectIncomes) - Total(Group.ePositonIndex.IndirectExpenses)
+        Return Nothing
+    End Function
+
+    ''' <summary>The group's figure (debit positive): its balance at the end date, or its amount over the period for an income or expense group.</summary>
+    Private Function Total(ByVal positionIndex As Group.ePositonIndex) As Decimal
+        Return CDec(If(dicGroupTotal(CInt(positionIndex)), 0D))
     End Function
 
     Private Function GetPaymentPerformance() As Decimal
@@ -201,7 +298,7 @@ Public Class frmRatioAnalysis
 
 #Region "Ireportform"
     ' Refreshing the Report here
-    Public Sub RefreshReport(ByVal sender As Object)
+    Public Sub RefreshReport(ByVal sender As Object) Implements IReportForm.RefreshReport
         ' Clear the Report & Fill it Again 
 
         UpdateReport()
@@ -226,10 +323,13 @@ Public Class frmRatioAnalysis
         Return Nothing
     End Function
 
-    Public Sub SetParam(Optional ByVal fileName As String = "")
+    Public Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
+        SetParam(New ParamRatioAnalysis With {.StartDate = New Date(Today.Year, 1, 1), .EndDate = Today, .ShowExplanation = True})
     End Sub
 
-    Public Sub SetParam(ByVal Options As Object)
+    Public Sub SetParam(ByVal Options As Object) Implements IReportForm.SetParam
+        DisplayOptions = CType(Options, ParamRatioAnalysis)
+        MyBase.Options = Options
     End Sub
 
 #End Region
@@ -244,8 +344,9 @@ Public Class frmRatioAnalysis
     End Sub
 
 
-    Public Sub UpdateReport()
-        MyBase.UpdateReport()
+    Public Sub UpdateReport() Implements IReportForm.UpdateReport
+        ShowGrid()
+        Text = "Ratio Analysis"
     End Sub
 
 

@@ -87,6 +87,22 @@ Partial Public Class ReportsR1Tests
                      Assert.Equal({"Capital Account 50000 Increase in Working Capital 50000", "Capital 50000"}, Lines(report, 1, 2, 3, 4))
                  End Sub)
     End Sub
+    <Fact>
+    Public Sub R10RatioAnalysisWorksTheRatiosOutOfTheGroups()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("RatioAnalysis")
+                     Dim shown As String() = Lines(report, 1, 2)
+                     ' Current assets 56000 (cash 21000, bank 27000, Ravi 8000), current liabilities -4000 (Mehta paid in advance); sales 20000, rent 3000.
+                     Assert.Contains("Working Capital 60000", shown)
+                     Assert.Contains("Nett Profit 17000", shown)
+                     Assert.Contains("Current Ratio -14.00 :1", shown)
+                     Assert.Contains("Nett Profit % 85.00 %", shown)
+                     Customize(main, Sub(dlg) Period(dlg, New Date(2025, 12, 1), New Date(2025, 12, 31)))
+                     shown = Lines(report, 1, 2)
+                     Assert.Contains("Working Capital 50000", shown)
+                     Assert.Contains("Nett Profit 0", shown)
+                 End Sub)
+    End Sub
 End Class
 
 ''' <summary>
