@@ -100,8 +100,15 @@ Public Class ReportsR24Tests
     ''' <summary>Presses F12 on the main window and answers the options dialog that opens with answer.</summary>
     Private Shared Sub Customize(ByVal main As Form, ByVal answer As Action(Of Form))
         Dim seen As Boolean
+        Dim failure As String = Nothing
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
+                               Dim box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Modal AndAlso x.GetType().Name = "MessageBoxForm")
+                               If box IsNot Nothing Then
+                                   failure = box.Controls.Cast(Of Control)().Aggregate("", Function(acc, c) acc & c.Text)
+                                   box.Close()
+                                   Return
+                               End If
                                Dim dlg As Form = Application.OpenForms.OfType(Of BaseDlgReportCustomize)().FirstOrDefault(Function(x) x.Modal)
                                If dlg Is Nothing Then Return
                                t.Stop()
@@ -112,6 +119,7 @@ Public Class ReportsR24Tests
         t.Start()
         Press(main, Keys.F12)
         t.Dispose()
+        Assert.Null(failure)
         Assert.True(seen, "no options dialog")
     End Sub
 
@@ -162,5 +170,148 @@ Public Class ReportsR24Tests
                      CType(report, IReportForm).SetParam(New ParamSalesPurchaseBillsPending With {.IsSalesPending = True})
                      Assert.Equal({"DN-1 Widget A Customer Alpha 3 3 80 240", "Grand Total 3 240"}, Rows(grd, 7, 8, 9, 13, 14, 15, 16))
                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub R34MaterialConsumptionValuesWhatWentOutAtAverageCost()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("MaterialConsumptionSummary")
+                     Dim grd As Syncfusion.Windows.Forms.Grid.GridControl = CType(Field(report, "grd"), Syncfusion.Windows.Forms.Grid.GridControl)
+                     Assert.Equal({"Stock Items 491.57", "Gadget B 188.24", "Widget A 303.33"}, Rows(grd, 1, 4).Select(Function(r) r.Trim()).ToArray())
+                     Customize(main, Sub(dlg) CType(Field(dlg, "chkDetailed"), CheckBox).Checked = False)
+                     Assert.Equal({"Stock Items 491.57"}, Rows(CType(Field(report, "grd"), Syncfusion.Windows.Forms.Grid.GridControl), 1, 4))
+                 End Sub)
+    End Sub
+
+    ''' <summary>Runs act, which opens a modal T, and answers it with answer (which closes it).</summary>
+    Private Shared Sub Answer(Of T As Form)(ByVal act As Action, ByVal answer As Action(Of T))
+        Dim seen As Boolean
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   Dim dlg As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Modal)
+                                   If dlg Is Nothing Then Return
+                                   timer.Stop()
+                                   seen = True
+                                   answer(dlg)
+                               End Sub
+        timer.Start()
+        act()
+        timer.Dispose()
+        Assert.True(seen, "no " & GetType(T).Name)
+    End Sub
+
+    <Fact>
+    Public Sub R44AReportIsFilteredEmailedAndPrintedToPreview()
+        WithMain(Sub(main)
+                     Dim report As BaseReports = CType(Open("StockVouchers"), BaseReports)
+                     Answer(Of DlgFilter)(AddressOf report.Filter, Sub(dlg)
+                                                                      Dim g As Syncfusion.Windows.Forms.Grid.GridControl = CType(Field(dlg, "grd"), Syncfusion.Windows.Forms.Grid.GridControl)
+                                                                      g(1, 4).Text = "Particulars"
+                                                                      g(1, 5).Text = "="
+                                                                      g(1, 6).Text = "Customer Alpha"
+                                                                      Press(dlg, Keys.Control Or Keys.A)
+                                                                  End Sub)
+                     Assert.Equal(3, report.GetReportText().Split({Environment.NewLine}, StringSplitOptions.None).Length)
+                     Assert.StartsWith("10-Dec-2026" & vbTab & "Customer Alpha" & vbTab & "Sales S-1" & vbTab, report.GetReportText().Split({Environment.NewLine}, StringSplitOptions.None)(2))
+                     Assert.DoesNotContain("Supplier Beta", report.GetReportText())
+
+                     Dim outbox As String = CSLMail.CSLMailClass.OutboxFolder
+                     Dim before As Integer = If(IO.Directory.Exists(outbox), IO.Directory.GetFiles(outbox).Length, 0)
+                     Answer(Of DlgEmail)(AddressOf report.EMail, Sub(dlg)
+                                                                    CType(Field(dlg, "cboTo"), Control).Text = "buyer@example.com"
+                                                                    CType(Field(dlg, "BarItem1"), Syncfusion.Windows.Forms.Tools.XPMenus.BarItem).PerformClick()
+                                                                End Sub)
+                     Dim sent As String = IO.File.ReadAllText(IO.Directory.GetFiles(outbox).OrderBy(Function(f) IO.File.GetLastWriteTime(f)).Last())
+                     Assert.Equal(before + 1, IO.Directory.GetFiles(outbox).Length)
+                     Assert.StartsWith("To: buyer@example.com" & Environment.NewLine & "Subject: Stock Vouchers: Gadget B", sent)
+                     Assert.Contains("Customer Alpha" & vbTab & "Sales S-1", sent)
+
+                     Press(main, Keys.Control Or Keys.P)
+                     Dim preview As frmPrintPreview = Application.OpenForms.OfType(Of frmPrintPreview)().Single()
+                     Assert.Same(report.ActiveGrid, preview.grd)
+                     Assert.Equal("Print Preview: Stock Vouchers: Gadget B", preview.Text)
+                     preview.Close()
+                 End Sub)
+    End Sub
+
+    ''' <summary>Answers the modal window open: an input box with StockCo2027 and OK, a message by closing it.</summary>
+    Private Shared Sub AnswerStockCo2027(ByVal sender As Object, ByVal e As EventArgs)
+        Dim dlg As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal)
+        If dlg Is Nothing Then Return
+        Dim box As TextBox = dlg.Controls.OfType(Of TextBox)().FirstOrDefault()
+        If box Is Nothing Then
+            dlg.Close()
+            Return
+        End If
+        box.Text = "StockCo2027"
+        dlg.Controls.OfType(Of Button)().First(Function(b) b.DialogResult = DialogResult.OK).PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub R45YearEndCarriesClosingBalancesIntoTheNextPeriod()
+        db.CreateCompanyDatabase("StockCo2027")
+        WithMain(Sub(main)
+                     Dim timer As New Timer With {.Interval = 100}
+                     AddHandler timer.Tick, AddressOf AnswerStockCo2027
+                     timer.Start()
+                     CType(Field(main, "bbiYearEnd"), DevExpress.XtraBars.BarButtonItem).PerformClick()
+                     timer.Dispose()
+                 End Sub)
+        Assert.Equal("23.0000 43.3333 996.6700", db.Query("StockCo2027", "SELECT Openingbalance, Openingrate, Openingvalue FROM tblStockItem WHERE Name = 'Widget A'").Rows(0).ItemArray.Select(Function(v) CDec(v).ToString("0.0000")).Aggregate(Function(a, b) a & " " & b))
+        Assert.Equal(1760D, CDec(db.Query("StockCo2027", "SELECT OpeningBalance FROM LEDGER WHERE Name = 'Customer Alpha'").Rows(0)(0)))
+    End Sub
+
+    ''' <summary>Each report of R24-R43 the gallery lists opens: no exception leaves it (the program would ask to end), only its own notes show.</summary>
+    <Fact>
+    Public Sub NoInventoryOrStatutoryReportThrowsWhileItOpens()
+        Dim failed As New List(Of String)
+        Dim messages As New List(Of String)
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToArray()
+                                       messages.Add(box.Text)
+                                       box.Close()
+                                   Next
+                               End Sub
+        timer.Start()
+        WithMain(Sub(main)
+                     For Each name As String In {"OrderSummary", "StockQueryReport", "ItemMovementAnalysis", "CategoryAnalysis", "StockVouchers", "ReOrderStatus", "OrderDetails",
+                                                 "SalesPurchaseBillsPending", "MaterialConsumptionSummary", "SerialNumberDetails", "SerialNumberHistory", "MfgJrnlComparision",
+                                                 "MfgOrderComparision", "MfgOrderDetails", "Cst", "ValueAddedTaxReturn", "VatClassificationVouchers", "Annexure1", "Annexure2",
+                                                 "Certificates", "ChallanSummary", "TCS27D", "TCSChallan", "ExciseStockRegister"}
+                         Try
+                             Dim report As Form = Open(name)
+                             Application.DoEvents()
+                             report.Close()
+                         Catch ex As Exception
+                             failed.Add(name & ": " & ex.GetType().Name & " " & ex.Message)
+                         End Try
+                     Next
+                 End Sub)
+        timer.Dispose()
+        Assert.Empty(failed)
+        ' The manufacturing reports' own notes: no layout file (7524.ds) and no order procedure, which nothing writes.
+        Assert.Equal({"WARNING SETUP", "MFG Order Process Details"}, messages)
+    End Sub
+
+    <Fact>
+    Public Sub R46TheDayBooksLedgerGetsAConfirmationLetter()
+        WithMain(Sub(main)
+                     Dim report As BaseReports = CType(Open("DayBook"), BaseReports)
+                     report.SetParam(New ParamDayBook With {.FromDate = New Date(2026, 12, 1), .ToDate = New Date(2026, 12, 31), .LedgerCriteriaID = Ids("Customer Alpha")})
+                     report.UpdateReport()
+                     Dim menu As ContextMenu = CType(report.GetGrids()(0).ContextMenu, ContextMenu)
+                     Dim timer As New Timer With {.Interval = 100}
+                     AddHandler timer.Tick, AddressOf AnswerStockCo2027
+                     timer.Start()
+                     menu.MenuItems.Cast(Of MenuItem)().Single(Function(m) m.Text = "Confirmation &Letter").PerformClick()
+                     timer.Dispose()
+                 End Sub)
+        Dim letter As New Xml.XmlDocument
+        letter.Load(IO.Path.Combine(IO.Path.GetTempPath(), "Confirmation Letter - Customer Alpha.xml"))
+        Dim text As String() = letter.GetElementsByTagName("w:t").Cast(Of Xml.XmlNode)().Select(Function(n) n.InnerText).ToArray()
+        Assert.Contains("To Customer Alpha", text)
+        Assert.Contains("Your account in our books shows the entries below and a balance of 1,520.00 Dr. Kindly confirm it, or tell us of any difference.", text)
+        Assert.Equal({"8-Dec-2026", "Customer Alpha", "SO-1", "800.00", "", "10-Dec-2026", "Customer Alpha", "S-1", "720.00", ""}, text.SkipWhile(Function(t) t <> "Credit").Skip(1).Take(10))
     End Sub
 End Class
