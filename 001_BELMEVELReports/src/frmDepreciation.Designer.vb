@@ -23,6 +23,13 @@ Partial Class frmDepreciation
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Me.Panel1 = New System.Windows.Forms.Panel
+        Me.grd = New GridExtensions.MyGridControl
+        Me.grdGT = New GridExtensions.MyGridControl
+        Me.grd.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.grdGT.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.grdGT.Height = 24
+        Me.Panel1.Controls.Add(Me.grd)
+        Me.Panel1.Controls.Add(Me.grdGT)
         Me.SuspendLayout()
         '
         'Panel1

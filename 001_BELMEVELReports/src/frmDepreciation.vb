@@ -39,7 +39,7 @@ Partial Public Class frmDepreciation
     ''' </summary>
     Private Sub frmDepreciation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
-            DisplayOptions = New ParamDepreciation
+            If DisplayOptions Is Nothing Then DisplayOptions = New ParamDepreciation
 
             ShowGrid()
             Customize()
@@ -71,8 +71,9 @@ Partial Public Class frmDepreciation
     Private Sub PutData()
         Try
 
-            ' Leaves only the header row, so each refresh rebuilds the list instead of
+            ' Leaves only the header row (emptied first: the grid counts its rows after the header), so each refresh rebuilds the list instead of
             ' appending to it.
+            grd.Rows.Count = 0
             grd.Rows.Count = 1
             grd.Refresh()
 
@@ -222,7 +223,7 @@ Partial Public Class frmDepreciation
             Dim rptCustomize As ReportCustomize
 
             rptCustomize = New ReportCustomize(Me.DisplayOptions)
-            rptCustomize.ShowDialog()
+            If rptCustomize.ShowDialog(Me) = DialogResult.OK Then PutData()
         Catch ex As Exception
         End Try
     End Sub
@@ -264,11 +265,12 @@ Partial Public Class frmDepreciation
     ''' fileName is not used; the grid is rebuilt with the current options.
     ''' </summary>
     Public Overloads Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
+        If DisplayOptions Is Nothing Then DisplayOptions = New ParamDepreciation
         PutData()
     End Sub
 
     Public Sub UpdateReport() Implements IReportForm.UpdateReport
-
+        PutData()
     End Sub
 #End Region
 

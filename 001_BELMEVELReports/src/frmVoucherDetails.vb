@@ -32,7 +32,7 @@ Partial Public Class frmVoucherDetails
     ''' </summary>
     Private Sub frmVoucherDetails_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
-            DisplayOptions = New ParamVoucherDetails
+            If DisplayOptions Is Nothing Then DisplayOptions = New ParamVoucherDetails
 
             ShowGrid()
             Customize()
@@ -65,6 +65,7 @@ Partial Public Class frmVoucherDetails
         Try
 
             ' Keeps only the header row, so the list is rebuilt each time.
+            grd.Rows.Count = 0
             grd.Rows.Count = 1
             grd.Refresh()
 
@@ -192,7 +193,7 @@ Partial Public Class frmVoucherDetails
             Dim rptCustomize As ReportCustomize
 
             rptCustomize = New ReportCustomize(Me.DisplayOptions)
-            rptCustomize.ShowDialog()
+            If rptCustomize.ShowDialog(Me) = DialogResult.OK Then PutData()
         Catch ex As Exception
         End Try
     End Sub
@@ -234,11 +235,12 @@ Partial Public Class frmVoucherDetails
     ''' fileName is not used; the grid is rebuilt with the current options.
     ''' </summary>
     Public Overloads Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
+        If DisplayOptions Is Nothing Then DisplayOptions = New ParamVoucherDetails
         PutData()
     End Sub
 
     Public Sub UpdateReport() Implements IReportForm.UpdateReport
-
+        PutData()
     End Sub
 #End Region
 

@@ -103,6 +103,38 @@ Partial Public Class ReportsR1Tests
                      Assert.Contains("Nett Profit 0", shown)
                  End Sub)
     End Sub
+    ''' <summary>Answers the next property-grid options dialog (ReportCustomize) a report opens with answer, then OK.</summary>
+    Private Shared Function OnReportCustomize(ByVal answer As Action(Of Object)) As Timer
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim dlg As ReportCustomize = Application.OpenForms.OfType(Of ReportCustomize)().FirstOrDefault()
+                               If dlg Is Nothing Then Return
+                               t.Stop()
+                               answer(dlg.Controls.OfType(Of PropertyGrid)().First().SelectedObject)
+                               dlg.Controls.OfType(Of Button)().First().PerformClick()
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    <Fact>
+    Public Sub R15DepreciationRunsOverThePeriodItsOptionsGive()
+        WithMain(Sub(main)
+                     Dim report As Form
+                     ' Furniture 7000 at 10 % a year, bought 15-Dec-2026: 17 days to the 31st, 6 to the 20th.
+                     Using OnReportCustomize(Sub(o)
+                                                 CType(o, ParamDepreciation).BeginDate = New Date(2026, 12, 1)
+                                                 CType(o, ParamDepreciation).EndDate = New Date(2026, 12, 31)
+                                             End Sub)
+                         report = Open("Depreciation")
+                     End Using
+                     Assert.Equal({"Furniture 10.00 0.00 32.60 0 32.60"}, Lines(report, 1, 2, 3, 4, 5, 6))
+                     Using OnReportCustomize(Sub(o) CType(o, ParamDepreciation).EndDate = New Date(2026, 12, 20))
+                         Press(main, Keys.F12)
+                     End Using
+                     Assert.Equal({"Furniture 10.00 0.00 11.51 0 11.51"}, Lines(report, 1, 2, 3, 4, 5, 6))
+                 End Sub)
+    End Sub
 End Class
 
 ''' <summary>
