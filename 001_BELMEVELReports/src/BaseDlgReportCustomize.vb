@@ -95,6 +95,8 @@ Public Class BaseDlgReportCustomize
         Controls.Add(BaseTabControl)
         Controls.Add(lblHeader)
         Controls.Add(PnlButtons)
+        ' The middle area some dialogs' designers lay their options on (it goes onto the Options tab with them).
+        Controls.Add(pbxMiddle)
     End Sub
 
     ''' <summary>The dialog's own controls (its designer puts them on the form) go on the Options tab, which is made big enough to show them.</summary>

@@ -318,6 +318,7 @@ Partial Public Class DlgCRPhysicalInventoryWorksheet
 		'TabPageExt2
 		'
 		Me.TabPageExt2.Controls.Add(Me.chkExpandAllLevels)
+		Me.TabPageExt2.Controls.Add(Me.FlowLayoutPanel1)
 		Me.TabPageExt2.Location = New System.Drawing.Point(1, 21)
 		Me.TabPageExt2.Margin = New System.Windows.Forms.Padding(5)
 		Me.TabPageExt2.Name = "TabPageExt2"

@@ -23,8 +23,8 @@ Imports WCLcs.clsGrid
 #Region "variables - General"
 	Public DisplayOptions As ParamStockSummary
 	Private sWindowID As String
-	''' <summary>The stock groups the group list offers.</summary>
-	Private Const GroupQuery As String = "SELECT StockGroupID AS GroupID, Name FROM StockGroup ORDER BY Name"
+	''' <summary>The stock groups the group list offers, under the top level (Primary, 0) that holds them all.</summary>
+	Private Const GroupQuery As String = "SELECT 0 AS GroupID, 'Primary' AS Name UNION ALL SELECT StockGroupID, Name FROM StockGroup"
 #End Region
 
 #Region "Update Controls - Interface Implementation"

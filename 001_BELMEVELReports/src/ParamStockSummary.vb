@@ -337,7 +337,7 @@ Public Class ParamStockSummary : Inherits ReportOptionsBase : Implements IParamS
     Public Property DetRates As ReportSetting = New ReportSetting
     Public Property DetValue As ReportSetting = New ReportSetting(True)
     Public Property FIFO As ReportSetting = New ReportSetting
-    Public Property Group As String
+    Public Property Group As String = "0"
     Public Property IsAllItems As Boolean
     Public Property IsExpand As Boolean
     Public Property IsShowQty As Boolean

@@ -51,8 +51,9 @@ Public Class frmPhysicalStockWorksheet
         Me.SetParam()
     End Sub
 
+    ''' <summary>Opens the options dialog (DlgCRPhysicalInventoryWorksheet, with the period); OK rebuilds the worksheet.</summary>
     Public Sub ShowCustomize(ByVal eTab As NORSAVANIntfce.eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements NORSAVANIntfce.IReportForm.ShowCustomize
-        Me.Customize()
+        ShowCustomize_Base(eTab, iUserTabIndex, DisplayOptions, selectControl)
     End Sub
     Public Shadows Function GetDateRange() As String Implements NORSAVANIntfce.IReportForm.GetDateRange
         ' A StartDate left at its default gives an empty string. Otherwise the result starts with
@@ -91,7 +92,7 @@ Public Class frmPhysicalStockWorksheet
             Cursor = Cursors.WaitCursor
 
             'Set The Display Options
-            DisplayOptions = New ParamStockSummary
+            DisplayOptions = New ParamStockSummary With {.StartDate = New Date(Today.Year, 1, 1), .EndDate = Today}
             ' This overload always starts from default options and discards any earlier ones.
             DisplayOptions.Reset()
 
@@ -136,6 +137,8 @@ Public Class frmPhysicalStockWorksheet
             Me.pnlGridContainer.SuspendLayout()
 
             Me.PrepareGridHeader()
+            Dim level As Integer = 0
+            FillRows(CType(CType(New StockSummaryData With {.Options = DisplayOptions}.GetData(), Collection.StockSummary.Data).Rows, Collection.StockSummary.RowCollection), level)
 
             Me.pnlGridContainer.ResumeLayout()
             Me.ResumeLayout()
@@ -264,10 +267,24 @@ Public Class frmPhysicalStockWorksheet
 
     End Sub
 
+    ''' <summary>
+    ''' The worksheet's rows: each stock item with its closing stock in the books as at the end date
+    ''' (quantity, rate, value) and an empty column for the quantity counted.
+    ''' </summary>
     Private Sub FillRows(ByRef rows As Collection.StockSummary.RowCollection, ByRef level As Integer, Optional ByVal startRow As Integer = -1)
-        Dim row As BELMEVEL.Reports.Collection.StockSummary.Row
-        Dim FormatStyle As GridExtensions.Formatting
-        FormatStyle = New GridExtensions.Formatting()
+        grd.ColCount = lStartCol + 4
+        grd.RowCount = rows.Count
+        For Each h As KeyValuePair(Of Integer, String) In New Dictionary(Of Integer, String) From {{0, "Particulars"}, {1, "Book Quantity"}, {2, "Rate"}, {3, "Value"}, {4, "Physical Quantity"}}
+            grd(0, lStartCol + h.Key).Text = h.Value
+        Next
+        grd.ColWidth(lStartCol) = 200
+        For i As Integer = 0 To rows.Count - 1
+            Dim row As Collection.StockSummary.Row = CType(rows(i), Collection.StockSummary.Row)
+            grd(lStartRow + i, lStartCol).Text = Space(level * 2) & row.Name
+            grd(lStartRow + i, lStartCol + 1).CellValue = row.Closing.Quantity
+            grd(lStartRow + i, lStartCol + 2).CellValue = row.Closing.Rate
+            grd(lStartRow + i, lStartCol + 3).CellValue = row.Closing.Value
+        Next
     End Sub
 
     Private Sub frmStockSummaryNew_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -158,4 +158,15 @@ Partial Public Class ReportsR24Tests
                      Assert.Equal(340D, CDec(gt.Float(0, 7)))
                  End Sub)
     End Sub
+    <Fact>
+    Public Sub R23PhysicalStockWorksheetListsTheBookStockToCount()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("PhysicalStockWorksheet")
+                     Dim grd As Syncfusion.Windows.Forms.Grid.GridControl = CType(Field(report, "grd"), Syncfusion.Windows.Forms.Grid.GridControl)
+                     Assert.Equal({"Gadget B 13", "Widget A 26"}, Rows(grd, 1, 2))
+                     Customize(main, Sub(dlg) Period(dlg, New Date(2026, 1, 1), New Date(2026, 12, 7)))
+                     ' Before the sale of 10 December: the openings and what was bought on the 5th.
+                     Assert.Equal({"Gadget B 15 1400", "Widget A 30 1300"}, Rows(grd, 1, 2, 4))
+                 End Sub)
+    End Sub
 End Class
