@@ -47,6 +47,7 @@ Partial Class DlgCRVoucherExtract
         Me.TabControlExt2.Name = "TabControlExt2"
         Me.TabControlExt2.SeparatorColor = System.Drawing.Color.White
         Me.TabControlExt2.Size = New System.Drawing.Size(0, 0)
+        Me.Controls.Add(Me.TabControlExt2)
         Me.TabControlExt2.TabIndex = 105
         '
         'TabPageExt1

@@ -135,9 +135,18 @@ End Class
         ' through and is handed to SetControls as well.
         Me.DisplayOptions = CType(prop, ParamVoucherExtract)
         Me.SetControls(prop)
+        If DisplayOptions Is Nothing Then Return
+        Dim types As DataTable = New DBMisc().GetDataTableSQL("SELECT 0 AS ID, '<All Vouchers>' AS Name UNION ALL SELECT VoucherType_Id, Name FROM VoucherType ORDER BY ID")
+        cboVchType.BindDataWithSelect(types.DefaultView, "ID", "Name", True)
+        cboVchType.SelectedValue = DisplayOptions.VchType
+        chkDetailed.Checked = DisplayOptions.ShowDetailed
     End Sub
 
+    ''' <summary>Writes the voucher type chosen and whether the ledgers show under their groups into the options.</summary>
     Public Sub UpdateReportParameters() Implements BELMEVEL.IReportCustomizeDialog.UpdateReportParameters
+        If cboVchType.SelectedValue IsNot Nothing Then DisplayOptions.VchType = CInt(cboVchType.SelectedValue)
+        DisplayOptions.VchTypeName = cboVchType.Text
+        DisplayOptions.ShowDetailed = chkDetailed.Checked
     End Sub
 
     ''' <summary>

@@ -25,82 +25,82 @@ Public Class ParamVoucherExtract
 	Private mVchTypeName As String
 	Public Property FromDaybook() As Boolean Implements IParamVoucherExtract.FromDaybook
 		Get
-
+			Return mFromDaybook
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mFromDaybook = Value
 		End Set
 	End Property
 
 	Public Property IsSalesExtract() As Boolean Implements IParamVoucherExtract.IsSalesExtract
 		Get
-
+			Return mIsSalesExtract
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mIsSalesExtract = Value
 		End Set
 	End Property
 
 	Public Property ShowDetailed() As Boolean Implements IParamVoucherExtract.ShowDetailed
 		Get
-
+			Return mShowDetailed
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mShowDetailed = Value
 		End Set
 	End Property
 
 	Public Property ExpandToAllLevel() As Boolean Implements IParamVoucherExtract.ExpandToAllLevel
 		Get
-
+			Return mExpandToAllLevel
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mExpandToAllLevel = Value
 		End Set
 	End Property
 
 	Public Property ShowColumnar() As Boolean Implements IParamVoucherExtract.ShowColumnar
 		Get
-
+			Return mShowColumnar
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mShowColumnar = Value
 		End Set
 	End Property
 
 	Public Property ShowExtract() As Boolean Implements IParamVoucherExtract.ShowExtract
 		Get
-
+			Return mShowExtract
 		End Get
 		Set(ByVal Value As Boolean)
-
+			mShowExtract = Value
 		End Set
 	End Property
 
 	Public Property VchType() As Int32 Implements IParamVoucherExtract.VchType
 		Get
-
+			Return mVchType
 		End Get
 		Set(ByVal Value As Int32)
-
+			mVchType = Value
 		End Set
 	End Property
 
 	Public Property VchAbbr() As String Implements IParamVoucherExtract.VchAbbr
 		Get
-
+			Return mVchAbbr
 		End Get
 		Set(ByVal Value As String)
-
+			mVchAbbr = Value
 		End Set
 	End Property
 
 	Public Property VchTypeName() As String Implements IParamVoucherExtract.VchTypeName
 		Get
-
+			Return mVchTypeName
 		End Get
 		Set(ByVal Value As String)
-
+			mVchTypeName = Value
 		End Set
 	End Property
 

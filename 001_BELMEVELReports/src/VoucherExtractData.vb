@@ -51,16 +51,25 @@ Public Class VoucherExtractData
 	End Sub
 
 	'get the Data
+	''' <summary>
+	''' The extract of the options' voucher type (all types when it is 0) over the period: a row per
+	''' group of the ledgers its vouchers moved, with those ledgers as child rows, each with its debits
+	''' and credits; DrTotal and CrTotal the totals.
+	''' </summary>
 	Public Function GetData() As Object Implements IReportData.GetData
-		Return Nothing
+		data = New Collection.VoucherExtact.Data With {.Rows = New Collection.VoucherExtact.RowCollection}
+		FillLedger(CType(data.Rows, Collection.VoucherExtact.RowCollection))
+		PutGrandTotal()
+		Return data
 	End Function
 
 	'get /set the Options
 	Public Property Options() As Object Implements IReportData.Options
 		Get
-			Return Nothing
+			Return DisplayOptions
 		End Get
 		Set(ByVal Value As Object)
+			DisplayOptions = CType(Value, ParamVoucherExtract)
 		End Set
 	End Property
 	Private Sub ShowGrid()
@@ -75,7 +84,26 @@ Public Class VoucherExtractData
 
 	End Sub
 
+	''' <summary>
+	''' The groups and their ledgers moved by the vouchers of the type in the period, with their debits and credits.
+	''' </summary>
 	Private Sub FillLedger(ByRef rows As Collection.VoucherExtact.RowCollection)
+		Dim dt As DataTable = New DBMisc().GetDataTableSQL(
+			"SELECT g.GroupID, g.Name AS GroupName, l.ID, l.Name, SUM(CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE 0 END) AS Dr, SUM(CASE WHEN a.DeemedPositive = 0 THEN a.Amount ELSE 0 END) AS Cr " &
+			"FROM AccountingAllocations a INNER JOIN Vouchers v ON v.VouchersID = a.VouchersID INNER JOIN LEDGER l ON l.ID = a.LedgerID LEFT JOIN [Group] g ON g.GroupID = l.ParentID " &
+			"WHERE v.IsCancelled = 0 AND v.IsOptional = 0 AND v.VoucherDate >= @p0 AND v.VoucherDate <= @p1 AND (@p2 = 0 OR v.VoucherTypesID = @p2) " &
+			"GROUP BY g.GroupID, g.Name, l.ID, l.Name ORDER BY g.Name, l.Name", DisplayOptions.StartDate, DisplayOptions.EndDate, DisplayOptions.VchType)
+		For Each r As DataRow In dt.Rows
+			Dim groupName As String = If(IsDBNull(r("GroupName")), "", r("GroupName").ToString())
+			Dim group As Collection.VoucherExtact.Row = rows.Cast(Of Collection.VoucherExtact.Row)().FirstOrDefault(Function(x) x.Name = groupName)
+			If group Is Nothing Then
+				group = New Collection.VoucherExtact.Row With {.ID = r("GroupID").ToString(), .Name = groupName, .Identifier = "Group", .Rows = New Collection.VoucherExtact.RowCollection}
+				rows.Add(group)
+			End If
+			group.Rows.Add(New Collection.VoucherExtact.Row With {.ID = r("ID").ToString(), .Name = r("Name").ToString(), .Identifier = "Ledger", .DrAmount = CDec(r("Dr")), .CrAmount = CDec(r("Cr"))})
+			group.DrAmount += CDec(r("Dr"))
+			group.CrAmount += CDec(r("Cr"))
+		Next
 	End Sub
 
 	Private Sub Put_1st_IndexData()
@@ -101,7 +129,8 @@ Public Class VoucherExtractData
 	End Sub
 
 	Private Sub PutGrandTotal()
-
+		data.DrTotal = data.Rows.Cast(Of Collection.VoucherExtact.Row)().Sum(Function(x) x.DrAmount)
+		data.CrTotal = data.Rows.Cast(Of Collection.VoucherExtact.Row)().Sum(Function(x) x.CrAmount)
 	End Sub
 
 	Private Sub GetRegExtractDetail()

@@ -2,6 +2,7 @@ Partial Class frmVoucherExtract
 	Inherits BaseReports
 
 	Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+		MyBase.Dispose(disposing)
 	End Sub
 	Friend WithEvents pnlGridContainer As System.Windows.Forms.Panel
 	Friend WithEvents grdGT As GridExtensions.MyGridControl
@@ -14,6 +15,18 @@ Partial Class frmVoucherExtract
 	'Do not modify it using the code editor.
 	<System.Diagnostics.DebuggerStepThrough()> _
 	Private Sub InitializeComponent()
+		Me.pnlGridContainer = New System.Windows.Forms.Panel
+		Me.grd = New GridExtensions.MyGridControl
+		Me.grdGT = New GridExtensions.MyGridControl
+		Me.pnlGridContainer.Dock = System.Windows.Forms.DockStyle.Fill
+		Me.grd.Dock = System.Windows.Forms.DockStyle.Fill
+		Me.grdGT.Dock = System.Windows.Forms.DockStyle.Bottom
+		Me.grdGT.Height = 24
+		Me.pnlGridContainer.Controls.Add(Me.grd)
+		Me.pnlGridContainer.Controls.Add(Me.grdGT)
+		Me.Controls.Add(Me.pnlGridContainer)
+		Me.ClientSize = New System.Drawing.Size(640, 480)
+		Me.Text = "Voucher Extract"
 	End Sub
 
 End Class

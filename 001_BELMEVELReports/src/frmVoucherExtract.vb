@@ -53,6 +53,8 @@ Public Class frmVoucherExtract
 	Dim cDrTotal, cCrTotal As Decimal
 
 	Public Sub New()
+		MyBase.New()
+		InitializeComponent()
 	End Sub
 
 	Private Sub frmVoucherExtract_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
@@ -65,6 +67,15 @@ Public Class frmVoucherExtract
 	End Sub
 
 	Private Sub MakeColumn()
+		grd.RowCount = 0
+		grd.ColCount = ECOL.In_Rate
+		grd(0, ECOL.PARTICULARS).Text = "Particulars"
+		grd(0, ECOL.In_Qty).Text = "Debit"
+		grd(0, ECOL.In_Rate).Text = "Credit"
+		grd.ColWidth(ECOL.PARTICULARS) = 240
+		For c As Integer = 1 To ECOL.ID
+			grd.Cols(c).Hidden = True
+		Next
 	End Sub
 
 	Private Sub PutColorLine(ByRef dcolorrow As Int32)
@@ -74,12 +85,28 @@ Public Class frmVoucherExtract
 	End Sub
 
 	Private Sub PutGrandTotalxml(ByVal data As BELMEVEL.Reports.Collection.VoucherExtact.Data)
+		grdGT.ColCount = ECOL.In_Rate
+		grdGT.RowCount = 1
+		grdGT(0, ECOL.PARTICULARS).Text = "Grand Total"
+		grdGT.Float(0, ECOL.In_Qty) = data.DrTotal
+		grdGT.Float(0, ECOL.In_Rate) = data.CrTotal
 	End Sub
 
 	Private Sub FillColumn(ByRef rowIndex As Int32, ByRef col As Int32, ByVal row As BELMEVEL.Reports.Collection.VoucherExtact.Row, Optional ByVal bShowConsumption As Boolean = False)
 	End Sub
 
+	''' <summary>
+	''' Puts rows from the grid's end on: their names (indented by level), debits and credits, and (ShowDetailed) the rows under each.
+	''' </summary>
 	Private Sub FillRows(ByRef rows As BELMEVEL.Reports.Collection.VoucherExtact.RowCollection, ByRef level As Int32, Optional ByVal startRow As Int32 = -1)
+		For Each row As BELMEVEL.Reports.Collection.VoucherExtact.Row In rows
+			grd.RowCount += 1
+			grd(grd.RowCount, ECOL.ID).Text = row.ID
+			grd(grd.RowCount, ECOL.PARTICULARS).Text = Space(level * 4) & row.Name
+			If row.DrAmount <> 0 Then grd.Float(grd.RowCount, ECOL.In_Qty) = row.DrAmount
+			If row.CrAmount <> 0 Then grd.Float(grd.RowCount, ECOL.In_Rate) = row.CrAmount
+			If DisplayOptions.ShowDetailed AndAlso row.Rows IsNot Nothing Then FillRows(row.Rows, level + 1)
+		Next
 	End Sub
 
 	Private Sub Customize()
@@ -87,6 +114,7 @@ Public Class frmVoucherExtract
 
 #Region " UpdatePeriodMenu implementation "
 	Public Sub RefreshReport(ByVal sender As Object) Implements IReportForm.RefreshReport
+		UpdateReport()
 	End Sub
 #End Region
 
@@ -103,6 +131,7 @@ Public Class frmVoucherExtract
 #Region " IWindowID Implementation "
 
 	Public Function GetWindowID() As String Implements IWindowID.GetWindowID
+		Return WID.Reports.AccountBooks.VoucherExtract
 	End Function
 
 	Public Sub _Preview()
@@ -119,28 +148,41 @@ Public Class frmVoucherExtract
 	''' non-String argument binds to the Object overload below.
 	''' </summary>
 	Public Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
+		SetParam(New ParamVoucherExtract With {.StartDate = New Date(Today.Year, 1, 1), .EndDate = Today, .ShowDetailed = True})
 	End Sub
 
 	Public Sub SetParam(ByVal Options As Object) Implements IReportForm.SetParam
+		DisplayOptions = CType(Options, ParamVoucherExtract)
+		MyBase.Options = Options
 	End Sub
 
 	Public Sub ResizeToFit() Implements IReportForm.ResizeToFit
 	End Sub
 
+	''' <summary>
+	''' The extract (VoucherExtractData): the groups (their ledgers under them when ShowDetailed) with their debits and credits, and the totals.
+	''' </summary>
 	Public Sub UpdateReport() Implements IReportForm.UpdateReport
-
+		Dim data As BELMEVEL.Reports.Collection.VoucherExtact.Data = CType(New VoucherExtractData With {.DisplayOptions = DisplayOptions}.GetData(), BELMEVEL.Reports.Collection.VoucherExtact.Data)
+		MakeColumn()
+		FillRows(CType(data.Rows, BELMEVEL.Reports.Collection.VoucherExtact.RowCollection), 0)
+		PutGrandTotalxml(data)
+		Text = GetReportTitle()
 	End Sub
 
 	Public Function GetReportTitle() As String Implements IReportForm.GetReportTitle
+		Return "Voucher Extract" & If(DisplayOptions Is Nothing OrElse DisplayOptions.VchType = 0, "", ": " & DisplayOptions.VchTypeName)
 	End Function
 
 	Public Function GetDateRange() As String Implements IReportForm.GetDateRange
+		Return MyBase.GetDateRange()
 	End Function
 
 	Public Function GetGridMergeOrder() As Boolean() Implements IReportForm.GetGridMergeOrder
 	End Function
 
 	Public Function GetGrids() As Syncfusion.Windows.Forms.Grid.GridControl() Implements IReportForm.GetGrids
+		Return New Syncfusion.Windows.Forms.Grid.GridControl() {grd, grdGT}
 	End Function
 
 	Private Sub frmVoucherExtract_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)

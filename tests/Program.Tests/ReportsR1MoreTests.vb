@@ -135,6 +135,21 @@ Partial Public Class ReportsR1Tests
                      Assert.Equal({"Furniture 10.00 0.00 11.51 0 11.51"}, Lines(report, 1, 2, 3, 4, 5, 6))
                  End Sub)
     End Sub
+    <Fact>
+    Public Sub R13VoucherExtractTotalsTheLedgersOfAVoucherType()
+        db.Execute("ReportCo", "UPDATE Vouchers SET VoucherTypesID = 1 WHERE VoucherNumber LIKE 'P-%'")
+        WithMain(Sub(main)
+                     Dim report As Form = Open("VoucherExtract")
+                     Assert.Equal(71000D, Grid(report, "grdGT").Float(0, 5))
+                     Customize(main, Sub(dlg)
+                                         Period(dlg, New Date(2026, 12, 1), New Date(2026, 12, 31))
+                                         CType(Field(dlg, "cboVchType"), BELMEVEL.UI.Controls.AutoCompleteCombo).SelectedIndex = 1
+                                     End Sub)
+                     ' The payment of 15 December: rent 3000 and furniture 7000 from the bank.
+                     Assert.Equal({"Bank Accounts 10000", "State Bank 10000", "Fixed Assets 7000", "Furniture 7000", "Indirect Expenses 3000", "Rent 3000"}, Lines(report, 4, 5, 6))
+                     Assert.Equal(10000D, Grid(report, "grdGT").Float(0, 6))
+                 End Sub)
+    End Sub
 End Class
 
 ''' <summary>
