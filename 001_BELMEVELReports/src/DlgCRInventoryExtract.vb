@@ -45,9 +45,20 @@ Public Class DlgCRInventoryExtract
       Return sWindowID
    End Function
 
+   ''' <summary>
+   ''' Lists the company's voucher types (all types first) with the options' one selected.
+   ''' </summary>
    Public Sub UpdateControls(ByVal prop As Object) Implements IReportCustomizeDialog.UpdateControls
+      Dim options As ParamInventoryExtract = CType(prop, ParamInventoryExtract)
+      DisplayOptions = options
+      Dim types As DataTable = New DBMisc().GetDataTableSQL("SELECT 0 AS ID, '<All Vouchers>' AS Name UNION ALL SELECT VoucherType_Id, Name FROM VoucherType ORDER BY ID")
+      cboVchType.BindDataWithSelect(types.DefaultView, "ID", "Name", True)
+      cboVchType.SelectedValue = options.VchType
+      chkDetailed.Checked = options.ShowDetailed
    End Sub
 
    Public Sub UpdateReportParameters() Implements IReportCustomizeDialog.UpdateReportParameters
+      If cboVchType.SelectedValue IsNot Nothing Then DisplayOptions.VchType = CInt(cboVchType.SelectedValue)
+      DisplayOptions.ShowDetailed = chkDetailed.Checked
    End Sub
 End Class

@@ -58,20 +58,45 @@ Imports BELMEVEL.DAL
 
 	End Function
 
+	''' <summary>
+	''' The stock items the vouchers of the options' type (all when 0) moved over the period, each with what came in and went out (quantity, rate, value; StockVoucherLines).
+	''' </summary>
 	Private Sub GetInventoryRows(ByVal rows As Collection.StockSummary.RowCollection, ByVal Multipler As Decimal)
-
+		Dim dt As DataTable = New DBMisc().GetDataTableSQL(
+			"SELECT StockItemsID, ItemName, SUM(CASE WHEN Direction = 1 THEN Quantity ELSE 0 END) AS InQty, SUM(CASE WHEN Direction = 1 THEN Amount ELSE 0 END) AS InValue, " &
+			"SUM(CASE WHEN Direction = -1 THEN Quantity ELSE 0 END) AS OutQty, SUM(CASE WHEN Direction = -1 THEN Amount ELSE 0 END) AS OutValue FROM StockVoucherLines " &
+			"WHERE Direction <> 0 AND VoucherDate >= @p0 AND VoucherDate <= @p1 AND (@p2 = 0 OR VoucherTypesID = @p2) GROUP BY StockItemsID, ItemName ORDER BY ItemName",
+			DisplayOptions.StartDate, DisplayOptions.EndDate, DisplayOptions.VchType)
+		For Each r As DataRow In dt.Rows
+			Dim row As New Collection.StockSummary.Row With {.ID = CInt(r("StockItemsID")), .StockItemID = CInt(r("StockItemsID")), .Name = r("ItemName").ToString(), .Cols = New Collection.StockSummary.ColGroupCollection}
+			row.Inward = New Collection.StockSummary.Column With {.Quantity = CDec(r("InQty")), .Value = CDec(r("InValue")) * Multipler}
+			row.Outward = New Collection.StockSummary.Column With {.Quantity = CDec(r("OutQty")), .Value = CDec(r("OutValue")) * Multipler}
+			For Each c As Collection.StockSummary.Column In {row.Inward, row.Outward}
+				If c.Quantity <> 0 Then c.Rate = Math.Round(c.Value / c.Quantity, 2)
+			Next
+			rows.Add(row)
+		Next
 	End Sub
 
+	''' <summary>
+	''' The inventory extract (a StockSummary.Data of the items' inward and outward columns).
+	''' </summary>
 	Public Function GetData() Implements IReportData.GetData
-
+		Dim rows As New Collection.StockSummary.RowCollection
+		GetInventoryRows(rows, 1D)
+		data = New Collection.StockSummary.Data With {.Rows = rows}
+		count = rows.Count
+		GetTotalAmount()
+		Return data
 	End Function
 
 	Public Property Options() As Object Implements IReportData.Options
 		Get
+			Return DisplayOptions
 		End Get
 		Set(ByVal Value As Object)
+			DisplayOptions = CType(Value, ParamInventoryExtract)
 		End Set
-
 	End Property
 
 	Private Sub Customize()
@@ -83,7 +108,11 @@ Imports BELMEVEL.DAL
 	End Sub
 
 	Private Sub GetTotalAmount()
-
+		Dim rows As IEnumerable(Of Collection.StockSummary.Row) = data.Rows.Cast(Of Collection.StockSummary.Row)()
+		cTotalInQty = rows.Sum(Function(r) r.Inward.Quantity)
+		cTotalInValue = rows.Sum(Function(r) r.Inward.Value)
+		cTotalOutQty = rows.Sum(Function(r) r.Outward.Quantity)
+		cTotalOutValue = rows.Sum(Function(r) r.Outward.Value)
 	End Sub
 
 	''' <summary>

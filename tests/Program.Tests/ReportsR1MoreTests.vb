@@ -184,4 +184,16 @@ Partial Public Class ReportsR24Tests
                      Assert.Equal({"Gadget B 15 1400", "Widget A 30 1300"}, Rows(grd, 1, 2, 4))
                  End Sub)
     End Sub
+    <Fact>
+    Public Sub R13InventoryExtractTotalsTheItemsAVoucherTypeMoved()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("InventoryExtract")
+                     Dim grd As Syncfusion.Windows.Forms.Grid.GridControl = CType(Field(report, "grd"), Syncfusion.Windows.Forms.Grid.GridControl)
+                     Assert.Equal({"Gadget B 5 100 500 2 200 400", "Widget A 10 50 500 4 80 320"}, Rows(grd, 1, 2, 3, 4, 5, 6, 7))
+                     Customize(main, Sub(dlg) CType(Field(dlg, "cboVchType"), BELMEVEL.UI.Controls.AutoCompleteCombo).SelectedIndex = 5)
+                     ' Sales only: what went out on S-1.
+                     Assert.Equal({"Gadget B 0 0 0 2 200 400", "Widget A 0 0 0 4 80 320"}, Rows(grd, 1, 2, 3, 4, 5, 6, 7))
+                     Assert.Equal(720D, CDec(CType(Field(report, "grdGT"), GridExtensions.MyGridControl).Float(0, 7)))
+                 End Sub)
+    End Sub
 End Class
