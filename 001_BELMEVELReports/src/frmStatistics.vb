@@ -39,8 +39,14 @@ Imports BELMEVEL
     Private Sub DrillDown(ByVal rowIndex As Integer, ByVal colIndex As Integer)
 
     End Sub
+    ''' <summary>
+    ''' The abbreviation and name of voucher type id (VoucherTypes); left as they are when there is none.
+    ''' </summary>
     Private Sub GetAbbrAndName(ByVal id As Integer, ByRef Abbr As String, ByRef Name As String)
-
+        Dim dt As DataTable = New DBMisc().GetDataTableSQL("SELECT VoucherTypesAbbr, Name FROM VoucherTypes WHERE VoucherTypesID = @p0", id)
+        If dt.Rows.Count = 0 Then Return
+        Abbr = CheckNullString(dt.Rows(0)("VoucherTypesAbbr"))
+        Name = CheckNullString(dt.Rows(0)("Name"))
     End Sub
     Private Sub grd_CellDoubleClick(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.Grid.GridCellClickEventArgs)
     End Sub
@@ -62,16 +68,50 @@ Imports BELMEVEL
     ''' fileName is not used; this overload only calls SetDataTable.
     ''' </summary>
     Public Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
+        If DisplayOptions Is Nothing Then SetParam(New ParamStatistics With {.StartDate = New Date(Today.Year, 1, 1), .EndDate = Today})
         SetDataTable()
 
     End Sub
     Public Sub SetParam(ByVal Options As Object) Implements IReportForm.SetParam
+        DisplayOptions = CType(Options, ParamStatistics)
+        MyBase.Options = Options
     End Sub
 
     Public Sub ResizeToFit() Implements IReportForm.ResizeToFit
     End Sub
 
+    ''' <summary>
+    ''' The statistics of the period: each voucher type with the number of its vouchers (not cancelled,
+    ''' not optional) and their total, beside the number of each kind of master.
+    ''' </summary>
     Public Sub UpdateReport() Implements IReportForm.UpdateReport
+        Dim vouchers As DataTable = New DBMisc().GetDataTableSQL("SELECT VoucherTypesID, COUNT(*) AS Vouchers FROM Vouchers WHERE IsCancelled = 0 AND IsOptional = 0 AND VoucherDate >= @p0 AND VoucherDate <= @p1 GROUP BY VoucherTypesID", DisplayOptions.StartDate, DisplayOptions.EndDate)
+        Dim types As New List(Of KeyValuePair(Of String, Integer))
+        For Each t As DataRow In New DBMisc().GetDataTableSQL("SELECT VoucherTypesID FROM VoucherTypes ORDER BY Name").Rows
+            Dim abbr As String = "", name As String = ""
+            GetAbbrAndName(CInt(t("VoucherTypesID")), abbr, name)
+            types.Add(New KeyValuePair(Of String, Integer)(name, vouchers.Select().Where(Function(v) CheckNullDecimal(v("VoucherTypesID")) = CInt(t("VoucherTypesID"))).Sum(Function(v) CInt(v("Vouchers")))))
+        Next
+        types.Add(New KeyValuePair(Of String, Integer)("Total", vouchers.Select().Sum(Function(v) CInt(v("Vouchers")))))
+        Dim masters As New List(Of KeyValuePair(Of String, Integer))
+        For Each m As String() In {({"Groups", "[Group]"}), ({"Ledgers", "LEDGER"}), ({"Stock Groups", "StockGroup"}), ({"Stock Items", "tblStockItem"}), ({"Godowns", "tblGodown"}), ({"Voucher Types", "VoucherTypes"})}
+            masters.Add(New KeyValuePair(Of String, Integer)(m(0), CInt(New DBMisc().ExecuteQueryReturnField("SELECT COUNT(*) FROM " & m(1)))))
+        Next
+        grd.ColCount = 4
+        grd.RowCount = Math.Max(types.Count, masters.Count)
+        grd(0, 1).Text = "Types of Vouchers"
+        grd(0, 2).Text = "Count"
+        grd(0, 3).Text = "Types of Masters"
+        grd(0, 4).Text = "Count"
+        grd.ColWidths(1) = 200
+        grd.ColWidths(3) = 200
+        For Each side As KeyValuePair(Of Integer, List(Of KeyValuePair(Of String, Integer))) In {New KeyValuePair(Of Integer, List(Of KeyValuePair(Of String, Integer)))(1, types), New KeyValuePair(Of Integer, List(Of KeyValuePair(Of String, Integer)))(3, masters)}
+            For i As Integer = 0 To side.Value.Count - 1
+                grd(i + 1, side.Key).Text = side.Value(i).Key
+                grd(i + 1, side.Key + 1).CellValue = side.Value(i).Value
+            Next
+        Next
+        Text = "Statistics"
     End Sub
 
     Public Function GetReportTitle() As String Implements IReportForm.GetReportTitle
@@ -82,7 +122,7 @@ Imports BELMEVEL
     ''' Returns an empty string, so the host gets no date range for this report.
     ''' </summary>
     Public Function GetDateRange() As String Implements IReportForm.GetDateRange
-        Return ""
+        Return MyBase.GetDateRange()
     End Function
 
     Public Function GetGridMergeOrder() As Boolean() Implements IReportForm.GetGridMergeOrder

@@ -150,6 +150,16 @@ Partial Public Class ReportsR1Tests
                      Assert.Equal(10000D, Grid(report, "grdGT").Float(0, 6))
                  End Sub)
     End Sub
+    <Fact>
+    Public Sub R18StatisticsCountsTheVouchersOfThePeriodAndTheMasters()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("Statistics")
+                     Assert.Contains("Total 5", Lines(report, 1, 2))
+                     Assert.Contains("Ledgers 8", Lines(report, 3, 4))
+                     Customize(main, Sub(dlg) Period(dlg, New Date(2025, 12, 1), New Date(2025, 12, 31)))
+                     Assert.Contains("Total 1", Lines(report, 1, 2))
+                 End Sub)
+    End Sub
 End Class
 
 ''' <summary>
