@@ -16,29 +16,65 @@ Partial Public Class frmLetterOfCreditBangladesh
         Col4 = 4
     End Enum
     Dim DisplayOptions As ParamLetterOfCredit
+    ''' <summary>The LC shown (LetterOfCreditData).</summary>
+    Private data As Collection.LetterOfCredit.Data
     Private sSql As String
     Private dt As DataTable
 
     Public Sub New()
         InitializeComponent()
+        InitialiseGrid()
         ' Replaces the single-space title set in InitializeComponent.
         ReportTitle = ""
 
     End Sub
 
+    ''' <summary>
+    ''' Opens the options dialog over the report's options; OK rebuilds it.
+    ''' </summary>
     Private Sub Customize()
-
+        ShowCustomize_Base(eTabIndex.Default, 0, DisplayOptions)
     End Sub
 
+    ''' <summary>
+    ''' The designer declares the report's grid but never makes it: made here, filling its panel.
+    ''' </summary>
     Private Sub InitialiseGrid()
-
+        grd = New GridExtensions.MyGridControl With {.Dock = DockStyle.Fill}
+        pnlGridContainer.Dock = DockStyle.Fill
+        pnlGridContainer.Controls.Add(grd)
     End Sub
     Private Function getLCName() As String
+        Return If(data Is Nothing, "", data.LCName)
     End Function
     Private Function getLCOpeningDate() As Date
     End Function
+    ''' <summary>
+    ''' The LC's name, then its details two to a row (caption, value).
+    ''' </summary>
     Private Sub FillRows()
-
+        Dim details As New List(Of KeyValuePair(Of String, Object))
+        If data.Rows.Count > 0 Then
+            Dim r As Collection.LetterOfCredit.Row = CType(data.Rows(0), Collection.LetterOfCredit.Row)
+            For Each d As Object() In New Object() {New Object() {"Currency", r.Currency}, New Object() {"Currency Rate", r.CurrencyRate}, New Object() {"Goods Received Qty", r.GoodsReceivedQty},
+                    New Object() {"Comm. Invoice No", r.CommInvoiceNo}, New Object() {"Comm. Invoice Qty", r.CommInvoiceQty}, New Object() {"Comm. Invoice Value", r.CommInvoiceValue},
+                    New Object() {"Custom Invoice Value", r.CustomInvoiceValue}, New Object() {"Bill of Entry No", r.BillOfEntryNo}, New Object() {"Port of Loading", r.PortOfLoading},
+                    New Object() {"C&F Company", r.CfCompany}, New Object() {"Vessel Name", r.VesselName}, New Object() {"Voyage No", r.VoyageNo}}
+                details.Add(New KeyValuePair(Of String, Object)(CStr(d(0)), d(1)))
+            Next
+        End If
+        grd.ColCount = ECOL.Col4
+        grd.RowCount = (details.Count + 1) \ 2 + 1
+        grd(1, ECOL.Col1).Text = "Letter of Credit"
+        grd(1, ECOL.Col2).Text = getLCName()
+        For i As Integer = 0 To details.Count - 1
+            Dim col As Integer = If(i Mod 2 = 0, ECOL.Col1, ECOL.Col3)
+            grd(2 + i \ 2, col).Text = details(i).Key
+            grd(2 + i \ 2, col + 1).CellValue = details(i).Value
+        Next
+        For Each c As Integer In {ECOL.Col1, ECOL.Col2, ECOL.Col3, ECOL.Col4}
+            grd.ColWidth(c) = 150
+        Next
     End Sub
 
 
@@ -74,6 +110,7 @@ Partial Public Class frmLetterOfCreditBangladesh
     Private Sub grd_CellDoubleClick(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.Grid.GridCellClickEventArgs)
     End Sub
     Public Sub RefreshReport(ByVal sender As Object) Implements IReportForm.RefreshReport
+        UpdateReport()
     End Sub
 
 
@@ -85,26 +122,32 @@ Partial Public Class frmLetterOfCreditBangladesh
     End Sub
 
     Public Function GetWindowID() As String Implements IWindowID.GetWindowID
-
+        Return WID.Reports.LCManagement.LCRegister
     End Function
 
     Public Overloads Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
-
+        SetParam(New ParamLetterOfCredit With {.StartDate = New Date(Today.Year, 1, 1), .EndDate = Today})
     End Sub
 
     Public Overloads Sub SetParam(ByVal Options As Object) Implements IReportForm.SetParam
-
+        DisplayOptions = CType(Options, ParamLetterOfCredit)
+        MyBase.Options = Options
     End Sub
 
     Public Sub ResizeToFit() Implements IReportForm.ResizeToFit
 
     End Sub
+    ''' <summary>
+    ''' The LC of the options (LetterOfCreditData) and its details.
+    ''' </summary>
     Public Sub UpdateReport() Implements IReportForm.UpdateReport
-
+        data = CType(New LetterOfCreditData With {.DisplayOptions = DisplayOptions}.GetData(), Collection.LetterOfCredit.Data)
+        FillRows()
+        Text = GetReportTitle()
     End Sub
 
     Public Function GetReportTitle() As String Implements IReportForm.GetReportTitle
-
+        Return If(String.IsNullOrEmpty(DisplayOptions.Title), "Letter of Credit", DisplayOptions.Title)
     End Function
 
     Public Function GetDateRange() As String Implements IReportForm.GetDateRange

@@ -160,6 +160,23 @@ Partial Public Class ReportsR1Tests
                      Assert.Contains("Total 1", Lines(report, 1, 2))
                  End Sub)
     End Sub
+    <Fact>
+    Public Sub R20LetterOfCreditShowsTheLCTheLCScreenSaved()
+        WithMain(Sub(main)
+                     If db.Query("ReportCo", "SELECT iLCMasterId FROM tblLCMaster WHERE LCName = 'Import LC 1'").Rows.Count = 0 Then
+                         Call New BELMEVEL.Masters.MasterFactory().Show(WID.Masters.LCManagement.LCMaster)
+                         Dim lc As Form = main.MdiChildren.Single(Function(f) f.GetType().Name = "frmLCMaster")
+                         Press(lc, Keys.Alt Or Keys.C)
+                         CType(Field(lc, "txtName"), Control).Text = "Import LC 1"
+                         Press(lc, Keys.Control Or Keys.A)
+                         lc.Close()
+                     End If
+                     Dim report As Form = Open("LetterOfCreditBangladesh")
+                     Assert.Equal("Letter of Credit Import LC 1", Lines(report, 1, 2)(0))
+                     Customize(main, Sub(dlg) CType(Field(dlg, "txtTitle"), TextBox).Text = "LC Import LC 1")
+                     Assert.Equal("LC Import LC 1", report.Text)
+                 End Sub)
+    End Sub
 End Class
 
 ''' <summary>
