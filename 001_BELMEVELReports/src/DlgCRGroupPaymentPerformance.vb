@@ -45,9 +45,19 @@ Public Class DlgCRGroupPaymentPerformance
       Return sWindowID
    End Function
 
+   ''' <summary>
+   ''' Lists the account groups with the options' group selected.
+   ''' </summary>
    Public Sub UpdateControls(ByVal prop As Object) Implements IReportCustomizeDialog.UpdateControls
+      DisplayOptions = CType(prop, ParamGroupPaymentPerformance)
+      Dim groups As DataTable = New DBMisc().GetDataTableSQL("SELECT GroupID, Name FROM [Group] ORDER BY Name")
+      cboGroupName.BindDataWithSelect(groups.DefaultView, "GroupID", "Name", True)
+      cboGroupName.SelectedValue = DisplayOptions.ParentGroupID
+      chkDetailed.Checked = DisplayOptions.IsLedgerWise
    End Sub
 
    Public Sub UpdateReportParameters() Implements IReportCustomizeDialog.UpdateReportParameters
+      If cboGroupName.SelectedValue IsNot Nothing Then DisplayOptions.ParentGroupID = CInt(cboGroupName.SelectedValue)
+      DisplayOptions.IsLedgerWise = chkDetailed.Checked
    End Sub
 End Class

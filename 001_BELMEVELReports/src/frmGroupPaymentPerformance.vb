@@ -46,14 +46,40 @@ Imports BELMEVEL.Common.FuncAccount2
     ''' </summary>
     Dim sGroupsList As String
 
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
     Private Sub Customize()
     End Sub
+    ''' <summary>
+    ''' The options' group and the groups under it, as a list of IDs.
+    ''' </summary>
     Private Function GetGroupsList() As String
-
+        Dim groups As DataTable = New DBMisc().GetDataTableSQL("SELECT GroupID, ParentID FROM [Group]")
+        Dim ids As New List(Of Integer) From {DisplayOptions.ParentGroupID}
+        For i As Integer = 0 To groups.Rows.Count
+            ids.AddRange(groups.Select().Where(Function(g) ids.Contains(CInt(g("ParentID"))) AndAlso Not ids.Contains(CInt(g("GroupID")))).Select(Function(g) CInt(g("GroupID"))).ToArray())
+        Next
+        sGroupsList = String.Join(",", ids)
+        Return sGroupsList
     End Function
 
+    ''' <summary>
+    ''' The ledgers under the options' group with their bills as at the end date: billed (new
+    ''' references), received against them, pending, and the days they took to pay on average.
+    ''' </summary>
     Private Sub ShowGrid()
-
+        grd.RowCount = 0
+        grd.ColCount = 5
+        For Each h As KeyValuePair(Of Integer, String) In New Dictionary(Of Integer, String) From {{1, "Particulars"}, {2, "Billed"}, {3, "Received"}, {4, "Pending"}, {5, "Avg. Days to Pay"}}
+            grd(0, h.Key).Text = h.Value
+        Next
+        grd.ColWidth(1) = 200
+        Dim datarow As Integer = 0
+        FillLedgers(datarow, 0, GetGroupsList())
+        PutGrandTotal()
     End Sub
 
     Private Sub MakeAutoColumn()
@@ -91,9 +117,36 @@ Imports BELMEVEL.Common.FuncAccount2
     ''' <summary>
     ''' The group id comes in as a String here and in GetLedgers, while FillGroups and
     ''' PutGroupsLedgers take an Integer, so callers convert between them.
+    ''' Puts the ledgers of the groups (their IDs) that have bills, from datarow on: billed, received,
+    ''' pending and the average days from a bill's date to the payments against it (weighted by the
+    ''' amounts paid); returns the last row filled.
     ''' </summary>
     Private Function FillLedgers(ByRef datarow As Integer, ByVal iLevel As Integer, ByVal sGroupID As String) As Integer
-
+        Dim dt As DataTable = New DBMisc().GetDataTableSQL("SELECT l.Name, b.Name AS Ref, b.BillType, b.Amount, v.VoucherDate FROM BillAllocations b INNER JOIN Vouchers v ON v.VouchersID = b.VouchersID " &
+            "INNER JOIN LEDGER l ON l.ID = b.LedgerID WHERE v.IsCancelled = 0 AND v.IsOptional = 0 AND v.VoucherDate <= @p0 AND l.ParentID IN (" & sGroupID & ") ORDER BY l.Name, v.VoucherDate", DisplayOptions.EndDate)
+        dicActuals = New System.Collections.Hashtable
+        For Each ledger As IGrouping(Of String, DataRow) In dt.Select().GroupBy(Function(r) r("Name").ToString())
+            Dim billed, received, weighted As Decimal
+            For Each bill As IGrouping(Of String, DataRow) In ledger.GroupBy(Function(r) r("Ref").ToString())
+                Dim billDate As Date = bill.Min(Function(r) CDate(r("VoucherDate")))
+                For Each r As DataRow In bill
+                    If CInt(r("BillType")) = eBillType.NewRef Then billed += CDec(r("Amount"))
+                    If CInt(r("BillType")) = eBillType.AgstRef Then
+                        received += CDec(r("Amount"))
+                        weighted += CDec(r("Amount")) * CDec((CDate(r("VoucherDate")) - billDate).TotalDays)
+                    End If
+                Next
+            Next
+            datarow += 1
+            grd.RowCount = datarow
+            grd(datarow, 1).Text = Space(iLevel * 2) & ledger.Key
+            grd.Float(datarow, 2) = billed
+            grd.Float(datarow, 3) = received
+            grd.Float(datarow, 4) = billed - received
+            grd.Float(datarow, 5) = If(received = 0, 0D, Math.Round(weighted / received, 1))
+            dicActuals(ledger.Key) = New Decimal() {billed, received}
+        Next
+        Return datarow
     End Function
 
     Private Sub DrawAmountBorder(ByVal dParentrow As Integer)
@@ -101,7 +154,13 @@ Imports BELMEVEL.Common.FuncAccount2
     End Sub
 
     Private Sub PutGrandTotal()
-
+        grdGT.ColCount = 5
+        grdGT.RowCount = 1
+        grdGT(0, 1).Text = "Grand Total"
+        Dim totals As IEnumerable(Of Decimal()) = dicActuals.Values.Cast(Of Decimal())()
+        grdGT.Float(0, 2) = totals.Sum(Function(t) t(0))
+        grdGT.Float(0, 3) = totals.Sum(Function(t) t(1))
+        grdGT.Float(0, 4) = totals.Sum(Function(t) t(0) - t(1))
     End Sub
 
     Public Sub GoForward()
@@ -171,14 +230,16 @@ Imports BELMEVEL.Common.FuncAccount2
 
 #Region "Customizable Interface Implemetation"
     Public Sub RefreshReport(ByVal sender As Object) Implements IReportForm.RefreshReport
-
+        UpdateReport()
     End Sub
 
     ''' <summary>
     ''' Private, so it can be reached only through an ICustomizable reference. selectControl is
     ''' ByRef, so anything assigned to it reaches the caller.
+    ''' Opens the options dialog (DlgCRGroupPaymentPerformance: the group, the period); OK rebuilds the report.
     ''' </summary>
     Private Sub ShowCustomize(ByVal eTab As eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements ICustomizable.ShowCustomize
+        ShowCustomize_Base(eTab, iUserTabIndex, DisplayOptions, selectControl)
     End Sub
 #End Region
 #Region "Window ID Interface Implementation"
@@ -191,24 +252,31 @@ Imports BELMEVEL.Common.FuncAccount2
     ''' the Object overload below.
     ''' </summary>
     Public Overloads Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
+        SetParam(New ParamGroupPaymentPerformance With {.ParentGroupID = Group.ePositonIndex.SundryDebtors, .StartDate = New Date(Today.Year, 1, 1), .EndDate = Today})
     End Sub
     Public Overloads Sub SetParam(ByVal Options As Object) Implements IReportForm.SetParam
+        DisplayOptions = CType(Options, ParamGroupPaymentPerformance)
+        MyBase.Options = Options
     End Sub
     Public Sub ResizeToFit() Implements IReportForm.ResizeToFit
     End Sub
     Public Sub UpdateReport() Implements IReportForm.UpdateReport
+        ShowGrid()
+        Text = "Group Payment Performance"
     End Sub
     Public Function GetReportTitle() As String Implements IReportForm.GetReportTitle
-
+        Return "Group Payment Performance"
     End Function
 
     Public Function GetDateRange() As String Implements IReportForm.GetDateRange
+        Return MyBase.GetDateRange()
     End Function
 
     Public Function GetGridMergeOrder() As Boolean() Implements IReportForm.GetGridMergeOrder
     End Function
 
     Public Function GetGrids() As Syncfusion.Windows.Forms.Grid.GridControl() Implements IReportForm.GetGrids
+        Return New Syncfusion.Windows.Forms.Grid.GridControl() {grd, grdGT}
     End Function
 
 #End Region
@@ -236,9 +304,10 @@ End Class
     ''' </summary>
     Public Property ParentGroupID() As Integer Implements IParamGroupPaymentPerformance.ParentGroupID
         Get
-            Return 0
+            Return mParentGroupID
         End Get
         Set(ByVal Value As Integer)
+            mParentGroupID = Value
         End Set
     End Property
 
@@ -246,50 +315,56 @@ End Class
     Private mSortingMethod As Integer
     Public Property SortingMethod() As Integer Implements IParamGroupPaymentPerformance.SortingMethod
         Get
-            Return 0
+            Return mSortingMethod
         End Get
         Set(ByVal Value As Integer)
+            mSortingMethod = Value
         End Set
     End Property
 
     Private mAppearenceOfName As Integer
     Public Property AppearenceOfName() As Integer Implements IParamGroupPaymentPerformance.AppearenceOfName
         Get
-            Return 0
+            Return mAppearenceOfName
         End Get
         Set(ByVal Value As Integer)
+            mAppearenceOfName = Value
         End Set
     End Property
     Private mIsLedgerWise As Boolean
     Public Property IsLedgerWise() As Boolean Implements IParamGroupPaymentPerformance.IsLedgerWise
         Get
-            Return False
+            Return mIsLedgerWise
         End Get
         Set(ByVal Value As Boolean)
+            mIsLedgerWise = Value
         End Set
     End Property
     Private mIsPrimeGroup As Boolean
     Public Property IsPrimeGroup() As Boolean Implements IParamGroupPaymentPerformance.IsPrimeGroup
         Get
-            Return False
+            Return mIsPrimeGroup
         End Get
         Set(ByVal Value As Boolean)
+            mIsPrimeGroup = Value
         End Set
     End Property
     Private mShowDetailed As Boolean
     Public Property ShowDetailed() As Boolean Implements IParamGroupPaymentPerformance.ShowDetailed
         Get
-            Return False
+            Return mShowDetailed
         End Get
         Set(ByVal Value As Boolean)
+            mShowDetailed = Value
         End Set
     End Property
     Private mExpandToAllLevel As Boolean
     Public Property ExpandToAllLevel() As Boolean Implements IParamGroupPaymentPerformance.ExpandToAllLevel
         Get
-            Return False
+            Return mExpandToAllLevel
         End Get
         Set(ByVal Value As Boolean)
+            mExpandToAllLevel = Value
         End Set
     End Property
 

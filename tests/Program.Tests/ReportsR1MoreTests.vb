@@ -40,12 +40,16 @@ Partial Public Class ReportsR1Tests
                  End Sub)
     End Sub
 
-    <Fact>
-    Public Sub R3BillsReceivableListsTheDebtorsPendingBills()
-        ' Bill INV-1: raised by the sales journal J-2 (20000), 12000 of it received by R-1.
+    ''' <summary>Bill INV-1 of Ravi Traders: raised by the sales journal J-2 (20000), 12000 of it received by R-1, both on 15-Dec-2026.</summary>
+    Private Shared Sub AddBillINV1()
         db.Execute("ReportCo", "INSERT INTO BillAllocations (VouchersID, LedgerID, Name, BillType, Amount, BillDate) SELECT VouchersID, (SELECT ID FROM LEDGER WHERE Name = 'Ravi Traders'), 'INV-1', CASE WHEN VoucherNumber = 'J-2' THEN 2 ELSE 1 END, Amount, VoucherDate " &
                    "FROM (SELECT v.VouchersID, v.VoucherNumber, v.VoucherDate, a.Amount FROM Vouchers v INNER JOIN AccountingAllocations a ON a.VouchersID = v.VouchersID AND a.LedgerID = (SELECT ID FROM LEDGER WHERE Name = 'Ravi Traders')) x " &
                    "WHERE VoucherNumber IN ('J-2', 'R-1') AND NOT EXISTS (SELECT 1 FROM BillAllocations WHERE Name = 'INV-1')")
+    End Sub
+
+    <Fact>
+    Public Sub R3BillsReceivableListsTheDebtorsPendingBills()
+        AddBillINV1()
         WithMain(Sub(main)
                      Dim report As Form = Open("BillsReceivables")
                      Assert.Equal({"Ravi Traders", "12/15/2026 INV-1 0 8000 Dr", "Sub Total 8000 Dr"}, Rows(Grid(report, "grd"), 4, 5, 7, 8, 9, 10).Skip(1).Select(Function(x) String.Join(" ", x.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries))))
@@ -175,6 +179,19 @@ Partial Public Class ReportsR1Tests
                      Assert.Equal("Letter of Credit Import LC 1", Lines(report, 1, 2)(0))
                      Customize(main, Sub(dlg) CType(Field(dlg, "txtTitle"), TextBox).Text = "LC Import LC 1")
                      Assert.Equal("LC Import LC 1", report.Text)
+                 End Sub)
+    End Sub
+    <Fact>
+    Public Sub R5PaymentPerformanceAveragesTheDaysTheDebtorsTookToPay()
+        AddBillINV1()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("GroupPaymentPerformance")
+                     Assert.Equal({"Ravi Traders 20000 12000 8000 0"}, Lines(report, 1, 2, 3, 4, 5))
+                     Customize(main, Sub(dlg)
+                                         Dim groups As BELMEVEL.UI.Controls.AutoCompleteCombo = CType(Field(dlg, "cboGroupName"), BELMEVEL.UI.Controls.AutoCompleteCombo)
+                                         groups.SelectedIndex = groups.FindStringExact("Sundry Creditors")
+                                     End Sub)
+                     Assert.Empty(Lines(report, 1))
                  End Sub)
     End Sub
 End Class
