@@ -1734,3 +1734,13 @@ BEGIN
     DELETE FROM D_Attendance_Details WHERE D_Attendance_DailyID = @D_Attendance_DailyID
 END
 GO
+-- w16b (001 reports R1-R23, stock summary): the stock movements the stock valuation works through
+-- (004 GetStockVouchers, ValuationMethodFactory): each item's opening balance (tblStockItem, dated
+-- before any voucher), then the stock lines of live vouchers, inward positive at their rate, outward
+-- negative (valued by the method).
+CREATE VIEW StockVouchers AS
+SELECT ID AS StockItemID, CAST('1900-01-01' AS datetime) AS VoucherDate, Openingbalance AS ActualQty, Openingrate AS Rate, Openingvalue AS Amount, CAST(NULL AS nvarchar(50)) AS TrackingNumber FROM tblStockItem WHERE Openingbalance <> 0
+UNION ALL
+SELECT StockItemsID, VoucherDate, Direction * Quantity, CASE WHEN Direction = 1 THEN Rate ELSE 0 END, CASE WHEN Direction = 1 THEN Amount ELSE 0 END, CAST(NULL AS nvarchar(50)) FROM StockVoucherLines WHERE Direction <> 0
+GO
+GO
