@@ -53,6 +53,7 @@ Partial Class MasterBaseNew
         Me.MasterToolbar = New System.Windows.Forms.ToolStrip
         Me.cmdCreateUDFField = New Landevel.UI.XpButton With {.Name = "cmdCreateUDFField", .Text = "Create UDF Field", .Dock = System.Windows.Forms.DockStyle.Bottom}
         Me.cmdEnterUDFData = New Landevel.UI.XpButton With {.Name = "cmdEnterUDFData", .Text = "Enter UDF Data", .Dock = System.Windows.Forms.DockStyle.Bottom}
+        Me.tbiCommonTasks = New Dashboard.Windows.Forms.XPTaskBarBoxItem With {.Name = "tbiCommonTasks", .Caption = "Common Tasks", .Dock = System.Windows.Forms.DockStyle.Top, .Visible = False}
         Me.pnlMasterName.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -84,6 +85,8 @@ Partial Class MasterBaseNew
         Me.Controls.Add(Me.pnlMasterName)
         Me.Controls.Add(Me.cmdCreateUDFField)
         Me.Controls.Add(Me.cmdEnterUDFData)
+        Me.pnlLeftContainer.Controls.Add(Me.tbiCommonTasks)
+        Me.tbiCommonTasks.BringToFront()
         Me.pnlOuterSub.SendToBack()
         Me.pnlMasterName.ResumeLayout(False)
         Me.ResumeLayout(False)

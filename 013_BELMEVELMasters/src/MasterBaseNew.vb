@@ -99,8 +99,17 @@ Public Class MasterBaseNew
     Public Property ShowProgress() As Boolean
     Public Property ShowSplash() As Boolean
     Public Property ShowSearchPanel() As Boolean
-    ''' <summary>Whether the screen shows its common tasks tray.</summary>
+    ''' <summary>Whether the screen shows its common tasks tray (in the left strip).</summary>
     Public Property ShowCommonTasksTray() As Boolean
+        Get
+            Return mShowCommonTasksTray
+        End Get
+        Set(ByVal value As Boolean)
+            mShowCommonTasksTray = value
+            tbiCommonTasks.Visible = value
+        End Set
+    End Property
+    Private mShowCommonTasksTray As Boolean
     Public Property State() As MasterBaseState
     Public Property WindowID() As String
 #Region "Toolbar enum and functions"
@@ -434,6 +443,7 @@ Public Class MasterBaseNew
 
     ''' <summary>Adds an entry to the screen's common tasks (the entry's tag names the task).</summary>
     Protected Sub AddToCommonTasks(ByVal text As String, ByVal tag As String, ByVal toolTip As String)
+        tbiCommonTasks.TaskItems.Add(New Dashboard.Windows.Forms.TaskItem(text.Replace("&", ""), tag, True, True, toolTip.Replace("&", "")))
         RaiseEvent InsertCommonTasks(New String() {text, tag, toolTip})
     End Sub
 
@@ -510,8 +520,8 @@ Public Class MasterBaseNew
 
     End Sub
 
-    Private Sub tbiCommonTasks_ItemClick(ByVal sender As Object, ByVal item As Dashboard.Windows.Forms.TaskItem)
-
+    Private Sub tbiCommonTasks_ItemClick(ByVal sender As Object, ByVal item As Dashboard.Windows.Forms.TaskItem) Handles tbiCommonTasks.ItemClick
+        RaiseEvent CommonTasksItemClicked(item.Tag)
     End Sub
     Protected Sub SelectFirstItemOfCombo()
 

@@ -14,7 +14,7 @@ Public Class MasterRecordsTests
     End Sub
 
     ''' <summary>Opens the master of window sWID in the main window and hands its screen to use.</summary>
-    Private Shared Sub OnMaster(ByVal sWID As String, ByVal use As Action(Of Form))
+    Friend Shared Sub OnMaster(ByVal sWID As String, ByVal use As Action(Of Form))
         Dim companies As New BELMEVEL.CompanyCollection
         companies.OpenCompany("HomeCo", True)
         Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)

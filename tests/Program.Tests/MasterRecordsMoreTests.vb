@@ -1,0 +1,73 @@
+Imports System.Reflection
+Imports BELMEVEL
+
+''' <summary>
+''' More of the masters M1-M16 (013) as the masters gallery's factory opens them on HomeCo: the MRP
+''' list's tasks, re-order levels, budgets, the stock item's lists, labels and the ledger's dialogs.
+''' </summary>
+<Collection("Company")>
+Public Class MasterRecordsMoreTests
+    Private ReadOnly db As CompanyDatabaseFixture
+
+    Public Sub New(ByVal fixture As CompanyDatabaseFixture)
+        db = fixture
+    End Sub
+
+    ''' <summary>Clicks the task tagged tag in the screen's common tasks (in its left strip).</summary>
+    Private Shared Sub ClickTask(ByVal screen As Form, ByVal tag As String)
+        Dim box As Dashboard.Windows.Forms.XPTaskBarBoxItem = CType(Field(screen, "tbiCommonTasks"), Dashboard.Windows.Forms.XPTaskBarBoxItem)
+        Assert.True(box.Visible)
+        box.Refresh()
+        Dim item As Dashboard.Windows.Forms.TaskItem = box.TaskItems.Cast(Of Dashboard.Windows.Forms.TaskItem)().Single(Function(i) i.Tag = tag)
+        Dim at As Drawing.RectangleF = item.Bounds
+        GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, New Object() {New MouseEventArgs(MouseButtons.Left, 1, CInt(at.X + 20), CInt(at.Y + at.Height / 2), 0)})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Runs action, answering Yes to every question (or message) shown meanwhile.</summary>
+    Private Shared Sub WithYes(ByVal action As Action)
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim q As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
+                               If q IsNot Nothing Then q.DialogResult = DialogResult.Yes
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MRPListTasksAddAlterAndDeleteAnItemsMRP()
+        db.Execute("HomeCo", "INSERT INTO tblStockItem (Name) VALUES ('MRP Soap')")
+        Dim item As Integer = CInt(db.Query("HomeCo", "SELECT ID FROM tblStockItem WHERE Name = 'MRP Soap'").Rows(0)(0))
+        Dim mrp As Func(Of Object) = Function() db.Query("HomeCo", "SELECT MRP FROM MRP WHERE ItemId = " & item).Rows.Cast(Of DataRow)().Select(Function(r) r(0)).SingleOrDefault()
+        Dim entry As Func(Of Form) = Function() Application.OpenForms.OfType(Of BELMEVEL.Masters.ItemMasterNew)().Single()
+        Dim pick As Action(Of Form) = Sub(list)
+                                          ClickTask(list, "Refresh")
+                                          Dim grd As DataGridView = CType(Field(list, "grd"), DataGridView)
+                                          grd.CurrentCell = grd.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("ItemName").Value) = "MRP Soap").Cells("ItemName")
+                                      End Sub
+        MasterRecordsTests.OnMaster(WID.Masters.Inventory.MRPList,
+            Sub(list)
+                ClickTask(list, "New")
+                CType(Field(entry(), "cmbItem"), ComboBox).SelectedValue = item
+                CType(Field(entry(), "txtMRP"), TextBox).Text = "99.5"
+                CType(Field(entry(), "btnSave"), Button).PerformClick()
+                Assert.Equal(99.5D, CDec(mrp()))
+
+                pick(list)
+                ClickTask(list, "Edit")
+                Assert.Equal(99.5D, CDec(CType(Field(entry(), "txtMRP"), TextBox).Text))
+                CType(Field(entry(), "txtMRP"), TextBox).Text = "120"
+                CType(Field(entry(), "btnSave"), Button).PerformClick()
+                Assert.Equal(120D, CDec(mrp()))
+
+                pick(list)
+                WithYes(Sub() ClickTask(list, "Delete"))
+                Assert.Null(mrp())
+            End Sub)
+    End Sub
+End Class
