@@ -29,8 +29,8 @@ Public Class Constants
     ''' <summary>The master ID that stands for "no master": a screen given it creates a new entry.</summary>
     Public Const PRIMARYCONNECTIONID As Integer = 0
     ' Column names of the stock item row (StockItem).
-    Public Const STOCKITEM_ADDITIONALUNITS As String = "Additionalunits"
-    Public Const STOCKITEM_BASEUNITS As String = "Baseunits"
+    Public Const STOCKITEM_ADDITIONALUNITS As String = "AlternateID"
+    Public Const STOCKITEM_BASEUNITS As String = "UnitID"
     Public Const STOCKITEM_BASICQTY As String = "Basicqty"
     Public Const STOCKITEM_CATEGORYID As String = "Categoryid"
     Public Const STOCKITEM_CONVERSION As String = "Conversion"

@@ -25,6 +25,8 @@ Partial Public Class frmReorderLevel
         Me.CreateDataEntry()
         HasPermissionToDelete()
         HasPermissionToSave()
+        ' The items of the screen's stock group (all, for -1) are listed once it opens.
+        cmbUnderView_SelectedIndexChanged(cmbUnderView, EventArgs.Empty)
     End Sub
 
     ''' <summary>
@@ -382,8 +384,12 @@ Partial Public Class frmReorderLevel
 
     End Sub
 
+    ''' <summary>Takes the re-order level off the item of the grid's current row and lists the items again.</summary>
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
-
+        Dim rows() As DataRow = dtID.Select("Row=" & grd.CurrentCell.RowIndex)
+        If rows.Length = 0 Then Return
+        m_db.ExecSQLQuery("DELETE FROM tblReorderLevel WHERE ItemID = @p0", CInt(rows(0)("ID")))
+        cmbUnderView_SelectedIndexChanged(cmbUnderView, EventArgs.Empty)
     End Sub
 
     Public Sub PrintDirect() Implements IDataEntry.PrintDirect
@@ -395,8 +401,26 @@ Partial Public Class frmReorderLevel
 
     End Sub
 
+    Private Const PeriodID As String = "(SELECT Per_PeriodID FROM [Period] WHERE Per_PeriodName = @p1)"
+    Private Const ProportionTypeID As String = "(SELECT Proportion_Type_Id FROM ProportionType WHERE Proportion_Type_Name = @p2)"
+    Private Const PriorityID As String = "COALESCE((SELECT RangeID FROM Priority_Type WHERE Priority = @p3), NULLIF(@p4, 0))"
+    ''' <summary>
+    ''' Stores each item's re-order row: its period, proportion type and priority, as named in the
+    ''' grid (a priority left blank keeps the one loaded, in the hidden column).
+    ''' </summary>
     Public Function Save() As Boolean Implements IDataEntry.Save
-
+        grd.SaveGrid()
+        For Each r As DataRow In dtID.Rows
+            Dim row As Integer = CInt(r("Row"))
+            If grd.GetCellText(row, 1) <> REORDERROW Then Continue For
+            Dim values() As Object = {CInt(r("ID")), grd.GetCellText(row, ECOL.Period).Trim(), grd.GetCellText(row, ECOL.PeriodType).Trim(), _
+                                      grd.GetCellText(row, ECOL.Priority).Trim(), Val(grd.GetCellText(row, ECOL.PriorityText))}
+            If m_db.ExecSQLQuery("UPDATE tblReorderLevel SET Per_PeriodID = " & PeriodID & ", ProportionType_Id = " & ProportionTypeID & ", Per_PriorityId = " & PriorityID & " WHERE ItemID = @p0", values) = 0 Then
+                m_db.ExecSQLQuery("INSERT INTO tblReorderLevel (ItemID, Per_PeriodID, ProportionType_Id, Per_PriorityId) VALUES (@p0, " & PeriodID & ", " & ProportionTypeID & ", " & PriorityID & ")", values)
+            End If
+        Next
+        cmbUnderView_SelectedIndexChanged(cmbUnderView, EventArgs.Empty)
+        Return True
     End Function
 
     Public Function SaveAs() As Boolean Implements IDataEntry.SaveAs
@@ -556,7 +580,8 @@ Partial Public Class frmReorderLevel
     ''' </summary>
     Private Sub LoadData()
         Dim dtReorder As DataTable = dttblReorder.Copy
-        dtReorder.Merge(dttblMinOrderQty, True)
+        If dttblMinOrderQty IsNot Nothing Then dtReorder.Merge(dttblMinOrderQty, True)
+        dtID.Clear()
         grd.Table = "tblReorderLevel"
         FillData(dtReorder)
 
@@ -624,7 +649,7 @@ Partial Public Class frmReorderLevel
                     If CInt(dr("Per_PriorityId")) = 0 Then
                         grd.Item(dRowR, ECOL.PriorityText) = ""
                     Else
-                        grd.Item(dRowR, ECOL.PriorityText) = dr("RangeID")
+                        grd.Item(dRowR, ECOL.PriorityText) = CStr(dr("RangeID"))
                     End If
 
                     ' The positional values match dtID's column order: ID, then Row.
@@ -661,6 +686,7 @@ Partial Public Class frmReorderLevel
 
                 End If
             Next
+            grd.RowCount = iRow - 1
         Catch ex As Exception
             TPMessageBox.Show(ex.Message)
         End Try

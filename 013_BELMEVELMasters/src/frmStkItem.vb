@@ -46,6 +46,7 @@ Partial Public Class frmStkItem
 
 			FillExpiryDateFormat()
 
+            FillUnitCombo()
             FillAltUnitCombo()
 
             ' The second and third unit combos share one fill routine, which receives the target
@@ -132,6 +133,9 @@ Partial Public Class frmStkItem
         Catch ex As Exception
         End Try
 
+        ' The saved items are picked for altering in the under-view list (the base screen's name strip).
+        MyBase.txtName.Visible = False
+        pnlMasterName.Visible = True
         ' A screen opened on a saved item (MasterFactory.Show with its ID) shows that item to alter.
         If ID IsNot Nothing AndAlso Val(ID) <> 0 Then ShowStockItem(CInt(ID)) Else CreateNew()
     End Sub
@@ -154,6 +158,18 @@ Partial Public Class frmStkItem
         chkSetStdRate.Checked = stockItem.IsStandardRates
         chkSpecifyDefaultLedgers.Checked = stockItem.IsDefaultLedgers
         chkTrackSerialNumbers.Checked = stockItem.TrackSerialNumbers
+        ShowInList(cmbUnits, stockItem.BaseUnits)
+        ShowInList(cmbAltUnit, stockItem.AdditionalUnits)
+        ShowInList(cmbUnder, stockItem.ParentGroupID)
+        ShowInList(cmbCategory, stockItem.CategoryID)
+        Dim mrp As DataRow = New BizLogic.MRPItem().List().Tables(0).Rows.Find(id)
+        txtMRP.Text = If(mrp Is Nothing, "", CDec(mrp("MRP")).ToString("0.####"))
+    End Sub
+
+    ''' <summary>Chooses the entry with this ID in cbo (none for an ID it does not list).</summary>
+    Private Shared Sub ShowInList(ByVal cbo As ComboBox, ByVal id As Integer)
+        cbo.SelectedValue = id
+        If cbo.SelectedValue Is Nothing OrElse CInt(cbo.SelectedValue) <> id Then cbo.SelectedIndex = -1
     End Sub
 
     ''' <summary>
@@ -692,21 +708,31 @@ Partial Public Class frmStkItem
 
 #Region " FillStockGroupCombo "
 
+    ''' <summary>The stock groups (the primary one and those under it), to put the item under.</summary>
     Private Sub FillStockGroupCombo()
-
+        FillList(cmbUnder, ConWin.GetDataTable("SELECT StockGroupID, Name FROM StockGroup ORDER BY Name"), "Name", "StockGroupID")
 	End Sub
+
+    ''' <summary>Lists the rows of dt in cbo (display shown, value kept), nothing chosen.</summary>
+    Private Shared Sub FillList(ByVal cbo As ComboBox, ByVal dt As DataTable, ByVal display As String, ByVal value As String)
+        cbo.DisplayMember = display
+        cbo.ValueMember = value
+        cbo.DataSource = dt
+        cbo.SelectedIndex = -1
+    End Sub
 
 #End Region
 
 #Region " FillStockCategoryCombo "
     Private Sub FillStockCategoryCombo()
-
+        FillList(cmbCategory, ConWin.GetDataTable("SELECT ID, Name FROM tblStockCategory ORDER BY Name"), "Name", "ID")
      End Sub
 #End Region
 
 #Region " FillUnitDatatable "
+    ''' <summary>The units of measure (ID, Sym), by symbol.</summary>
     Private Function FillUnitDatatable() As DataTable
-        Return Nothing
+        Return New UnitOfMeasureView().getUnitOfMeasureList()
 
     End Function
 
@@ -715,18 +741,19 @@ Partial Public Class frmStkItem
 #Region " FillUnitCombo "
 
   Private Sub FillUnitCombo(ByVal cbo As UI.Controls.AutoCompleteCombo)
-
+        FillList(cbo, FillUnitDatatable(), "Sym", "ID")
 	    End Sub
 #End Region
 
 #Region " FillUnitCombo "
     Private Sub FillUnitCombo()
-
+        FillUnitCombo(cmbUnits)
      End Sub
 #End Region
 
 #Region " FillAltUnitCombo "
     Private Sub FillAltUnitCombo()
+        FillUnitCombo(cmbAltUnit)
     End Sub
 #End Region
 
@@ -955,7 +982,13 @@ Partial Public Class frmStkItem
         stockItem.IsStandardRates = chkSetStdRate.Checked
         stockItem.IsDefaultLedgers = chkSpecifyDefaultLedgers.Checked
         stockItem.TrackSerialNumbers = chkTrackSerialNumbers.Checked
+        stockItem.BaseUnits = CInt(If(cmbUnits.SelectedValue, 0))
+        stockItem.AdditionalUnits = CInt(If(cmbAltUnit.SelectedValue, 0))
+        stockItem.ParentGroupID = CInt(If(cmbUnder.SelectedValue, 0))
+        stockItem.CategoryID = CInt(If(cmbCategory.SelectedValue, 0))
         stockItem.Save()
+        ' The item's MRP is its record in the MRP list.
+        If IsNumeric(txtMRP.Text) Then Call New BizLogic.MRPItem().Save(stockItem.PrimaryKey, CDec(txtMRP.Text))
         LastSavedRecordID = stockItem.PrimaryKey
         ID = stockItem.PrimaryKey
         FillcmbUnderviewCombo()
@@ -978,8 +1011,13 @@ Partial Public Class frmStkItem
     Public Sub CreateNew() Implements IDataEntry.CreateNew
         stockItem = New StockItemView().CreateStockItem()
         ID = 0
-        For Each box As Control In New Control() {txtName, txtPartNo, txtDesc, txtRemarks, txtQuantity, txtOpRate, txtRateValue}
+        For Each box As Control In New Control() {txtName, txtPartNo, txtDesc, txtRemarks, txtQuantity, txtOpRate, txtRateValue, txtMRP}
             box.Text = ""
+        Next
+        For Each list As ComboBox In New ComboBox() {cmbUnits, cmbAltUnit, cmbUnder, cmbCategory}
+            ' A bound list clears only on the second -1 after a choice (the first leaves the first entry).
+            list.SelectedIndex = -1
+            list.SelectedIndex = -1
         Next
         cmbUnderView.SelectedIndex = -1
     End Sub

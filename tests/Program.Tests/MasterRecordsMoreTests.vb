@@ -70,4 +70,57 @@ Public Class MasterRecordsMoreTests
                 Assert.Null(mrp())
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub StockItemStoresTheUnitsGroupCategoryAndMRPChosenFromItsLists()
+        db.Execute("HomeCo", "INSERT INTO tblUnitOfMeasurements (sSymbol) VALUES ('Box')", "INSERT INTO tblUnitOfMeasurements (sSymbol) VALUES ('Pcs')",
+                   "INSERT INTO tblStockCategory (Name) VALUES ('Hardware')")
+        Dim idOf As Func(Of String, Integer) = Function(sql) CInt(db.Query("HomeCo", sql).Rows(0)(0))
+        Dim box As Integer = idOf("SELECT iUnitOfMeasureID FROM tblUnitOfMeasurements WHERE sSymbol = 'Box'")
+        Dim pcs As Integer = idOf("SELECT iUnitOfMeasureID FROM tblUnitOfMeasurements WHERE sSymbol = 'Pcs'")
+        Dim hardware As Integer = idOf("SELECT ID FROM tblStockCategory WHERE Name = 'Hardware'")
+        Dim lists As String() = {"cmbUnits", "cmbAltUnit", "cmbUnder", "cmbCategory"}
+        MasterRecordsTests.OnMaster(WID.Masters.Inventory.StockItems,
+            Sub(f)
+                Dim list As Func(Of String, ComboBox) = Function(n) CType(Field(f, n), ComboBox)
+                Press(f, Keys.Alt Or Keys.C)
+                CType(Field(f, "txtName"), Control).Text = "Hinge Set"
+                list("cmbUnits").Text = "Pcs"
+                list("cmbAltUnit").Text = "Box"
+                list("cmbUnder").Text = "Primary"
+                list("cmbCategory").Text = "Hardware"
+                CType(Field(f, "txtMRP"), Control).Text = "45.5"
+                Press(f, Keys.Control Or Keys.A)
+                Dim row As DataRow = db.Query("HomeCo", "SELECT ID, UnitID, AlternateID, Parentgroupid, Categoryid FROM tblStockItem WHERE Name = 'Hinge Set'").Rows(0)
+                Assert.Equal(New Object() {pcs, box, 1, hardware}, New Object() {row(1), row(2), row(3), row(4)})
+                Assert.Equal(45.5D, CDec(db.Query("HomeCo", "SELECT MRP FROM MRP WHERE ItemId = " & CInt(row(0))).Rows(0)(0)))
+
+                Press(f, Keys.Alt Or Keys.C)
+                Assert.All(lists, Sub(n) Assert.Equal(-1, list(n).SelectedIndex))
+                Assert.Equal("", CType(Field(f, "txtMRP"), Control).Text)
+                CType(Field(f, "cmbUnderView"), ComboBox).SelectedValue = row(0)
+                Assert.Equal({"Pcs", "Box", "Primary", "Hardware", "45.5"}, lists.Select(Function(n) list(n).Text).Concat({CType(Field(f, "txtMRP"), Control).Text}).ToArray())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReorderLevelsListTheItemsAndSaveAndDeleteAnItemsLevel()
+        db.Execute("HomeCo", "INSERT INTO tblStockItem (Name) VALUES ('Reorder Nut')", "INSERT INTO Priority_Type (Priority) VALUES ('Urgent')")
+        Dim item As Integer = CInt(db.Query("HomeCo", "SELECT ID FROM tblStockItem WHERE Name = 'Reorder Nut'").Rows(0)(0))
+        Dim level As Func(Of DataRowCollection) = Function() db.Query("HomeCo", "SELECT p.Per_PeriodName, t.Priority FROM tblReorderLevel r LEFT JOIN [Period] p ON p.Per_PeriodID = r.Per_PeriodID LEFT JOIN Priority_Type t ON t.RangeID = r.Per_PriorityId WHERE r.ItemID = " & item).Rows
+        MasterRecordsTests.OnMaster(WID.Masters.Inventory.ReorderLevels,
+            Sub(f)
+                Dim grd As Object = Field(f, "grd")
+                Dim row As Func(Of Integer) = Function() Enumerable.Range(1, CInt(grd.RowCount)).Single(Function(r) CStr(grd.GetCellText(r, 3)) = "Reorder Nut")
+                grd.SetCellValue(row(), 6, "Months")
+                grd.SetCellValue(row(), 9, "Urgent")
+                Press(f, Keys.Control Or Keys.A)
+                Assert.Equal({"Months", "Urgent"}, level().Cast(Of DataRow)().Single().ItemArray)
+                Assert.Equal("Months", CStr(grd.GetCellText(row(), 6)))
+
+                grd.CurrentCell.MoveTo(row(), 6)
+                WithYes(Sub() Press(f, Keys.Alt Or Keys.D))
+                Assert.Equal(0, level().Count)
+            End Sub)
+    End Sub
 End Class

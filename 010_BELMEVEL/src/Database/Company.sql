@@ -1626,3 +1626,26 @@ GO
 -- the bridge writes them, else the company's VoucherType list).
 CREATE VIEW vw_BELMEVEL_SalesReportDatewise AS SELECT si.Name AS Stock_Item_Name, CAST(NULL AS nvarchar(255)) AS Stock_Group_Name, v.VoucherDate AS [Date], i.Quantity AS Quantity_Billed, i.Amount, i.Rate, MONTH(v.VoucherDate) AS [Month], YEAR(v.VoucherDate) AS [Year], l.Name AS Ledger_Name, v.VoucherNumber AS Voucher_No, COALESCE(t.Name, vt.Name) AS Voucher_Type_Name FROM InventoryAllocation i JOIN Vouchers v ON v.VouchersID = i.VouchersID LEFT JOIN VoucherTypes t ON t.VoucherTypesID = v.VoucherTypesID LEFT JOIN VoucherType vt ON vt.VoucherType_Id = v.VoucherTypesID LEFT JOIN tblStockItem si ON si.ID = i.StockItemsID LEFT JOIN LEDGER l ON l.ID = v.PartyLedgerID
 GO
+-- w12b (013 masters M1-M16, part 2): the stock item's group and category (013 StockItem.ParentGroupID/
+-- CategoryID; its units are UnitID/AlternateID); the primary stock group every group sits under
+-- (013 Constants.PRIMARY_STOCK_GROUP_ID = 1, StockGroup.InternalSave).
+ALTER TABLE tblStockItem ADD Parentgroupid int NULL
+GO
+ALTER TABLE tblStockItem ADD Categoryid int NULL
+GO
+SET IDENTITY_INSERT StockGroup ON;
+INSERT INTO StockGroup (StockGroupID, Name, ParentID) VALUES (1, 'Primary', 0)
+SET IDENTITY_INSERT StockGroup OFF
+GO
+-- w12b: the re-order levels of the items (013 frmReorderLevel: lib/Items/GetReorderLevelData.sql, Save) and
+-- the lists its grid names: periods (019 eReOrderPeriod), proportion types, priorities (RangeID).
+CREATE TABLE [Period] (Per_PeriodID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Per_PeriodName nvarchar(50) NULL)
+GO
+CREATE TABLE ProportionType (Proportion_Type_Id int IDENTITY(1,1) NOT NULL PRIMARY KEY, Proportion_Type_Name nvarchar(50) NULL)
+GO
+CREATE TABLE Priority_Type (RangeID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Priority nvarchar(50) NULL)
+GO
+CREATE TABLE tblReorderLevel (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, ItemID int NULL, Per_PeriodID int NULL, ProportionType_Id int NULL, Per_PriorityId int NULL, HighConsumption decimal(18,4) NULL, LowConsumption decimal(18,4) NULL)
+GO
+INSERT INTO [Period] (Per_PeriodName) VALUES ('Days'), ('Months'), ('Weeks'), ('Years')
+GO
