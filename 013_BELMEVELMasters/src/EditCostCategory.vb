@@ -16,13 +16,13 @@ Public Class EditCostCategory
 
     End Sub
     Public Function Save() As Boolean Implements IEditMasters.Save
-        Return True
+        Return SaveRows(dt, "tblCostCategory", "ID")
     End Function
     Public Function Title() As String Implements IEditMasters.Title
         Return WindowView.GetWindowNameByFormID(WindowView.GetCurrentForm)
     End Function
     Public Function UniqueIdentifier() As String Implements IEditMasters.UniqueIdentifier
-        Return "StockGroupMaster"
+        Return "CostCategoryMaster"
     End Function
 
 End Class

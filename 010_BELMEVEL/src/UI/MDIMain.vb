@@ -267,6 +267,7 @@ Partial Public Class MDIMain
         Help
         Search
         Customize
+        Print
     End Enum
 
     Private Sub MDIMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
@@ -389,6 +390,10 @@ Partial Public Class MDIMain
         'F12: the active report's options dialog
         kb = New HotKey(Keys.F12, False, False, False, True)
         kb.Tag = Accelerators.Customize
+        Me.RegisterHotKey(kb)
+        'Ctrl+P: the active report's print preview
+        kb = New HotKey(Keys.P, False, True, False, True)
+        kb.Tag = Accelerators.Print
         Me.RegisterHotKey(kb)
     End Sub
 
@@ -645,8 +650,32 @@ eh:
         WindowFactory.ShowAboutBox()
     End Sub
 
+    ''' <summary>Prints the active report to its print preview (Ctrl+P).</summary>
     Private Sub mnuPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        If TypeOf ActiveMdiChild Is BELMEVEL.Reports.BaseReports Then CType(ActiveMdiChild, BELMEVEL.Reports.BaseReports).Preview()
     End Sub
+
+    ''' <summary>What carries the caption of the active report: its window (the main window's caption follows it), or the main window when none is open.</summary>
+    Public ReadOnly Property acMain As Control
+        Get
+            Return If(ActiveMdiChild, CType(Me, Control))
+        End Get
+    End Property
+
+    ''' <summary>Whether the reports' right-click menu is offered (a report turns it off while it shows only totals).</summary>
+    Public Property RightClickAvailable As Boolean = True
+
+    ''' <summary>
+    ''' A report hands the main window its grids: the first one it hands is the grid the report
+    ''' works in (BaseReports.ActiveGrid), which the print preview prints.
+    ''' </summary>
+    Public Sub AddDataGridCustomization(ByVal grid As Syncfusion.Windows.Forms.Grid.GridControl)
+        Dim report As BELMEVEL.Reports.BaseReports = TryCast(grid.FindForm(), BELMEVEL.Reports.BaseReports)
+        If report Is Nothing OrElse reportsWithGrid.Contains(report) Then Return
+        reportsWithGrid.Add(report)
+        report.ActiveGrid = grid
+    End Sub
+    Private ReadOnly reportsWithGrid As New List(Of Form)
 
 #Region "File Menu Item Events"
     Private Sub mnuExit_Click(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiExit.ItemClick
@@ -685,6 +714,8 @@ eh:
                 ShowHomePage(sender, New System.EventArgs)
             Case Accelerators.Customize
                 If TypeOf ActiveMdiChild Is ICustomizable Then CType(ActiveMdiChild, ICustomizable).ShowCustomize(eTabIndex.DISPLAY)
+            Case Accelerators.Print
+                mnuPrint_Click(sender, EventArgs.Empty)
             Case Else
                 ProcessNavigateCommand(accl)
         End Select
@@ -884,15 +915,43 @@ eh:
     End Sub
     Private Sub bbiPrintLablePrinting_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiPrintLablePrinting.ItemClick
         Using f As New frmCustomize
-            f.ShowDialog(Me)
+            If f.ShowDialog(Me) = DialogResult.OK Then f.Report.ShowPreview()
         End Using
     End Sub
     ''' <summary>View > Smart Lists, Contacts, Customers and Tools > Restore Deleted Data: 011's windows, as children of the main window.</summary>
     Private WithEvents bbiSmartList As New DevExpress.XtraBars.BarButtonItem With {.Caption = "&Smart Lists"}
+    Private WithEvents bbiYearEnd As New DevExpress.XtraBars.BarButtonItem With {.Caption = "&Year-End Process..."}
+
+    ''' <summary>
+    ''' Tools > Year-End Process: carries the open company's closing balances (ledgers, stock items)
+    ''' into the company of the next period named (its database, made with File > New).
+    ''' </summary>
+    Private Sub bbiYearEnd_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiYearEnd.ItemClick
+        Dim destination As String = InputBox("The company of the next period (its database name):", "Year-End Process").Trim()
+        If destination = "" Then Return
+        Using process As New BELMEVEL.Reports.YearEndProcess(GetDatabase(), destination)
+            process.UpdateAllOpeningBalances()
+        End Using
+        MsgBox("The closing balances were carried into " & destination & ".", MsgBoxStyle.Information, "Year-End Process")
+    End Sub
     Private WithEvents bbiContacts As New DevExpress.XtraBars.BarButtonItem With {.Caption = "C&ontacts"}
     Private WithEvents bbiCustomers As New DevExpress.XtraBars.BarButtonItem With {.Caption = "C&ustomers"}
     Private Sub bbiSmartList_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiSmartList.ItemClick, bbiContacts.ItemClick, bbiCustomers.ItemClick, bbiRestore.ItemClick
         Dim f As Form = If(sender Is bbiSmartList, New frmSmartList(SmartListViews.loadView("Brands")), If(sender Is bbiContacts, New frmContacts, If(sender Is bbiCustomers, CType(New frmCustomersList, Form), New frmRestoreData)))
+        f.MdiParent = Me
+        f.Show()
+    End Sub
+    ''' <summary>View > Smart Charts: 008's chart designer, charting the quantities sold per stock item (011 Sales by Category).</summary>
+    Private WithEvents bbiSmartCharts As New DevExpress.XtraBars.BarButtonItem With {.Caption = "Smart C&harts"}
+    Private Sub bbiSmartCharts_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiSmartCharts.ItemClick
+        Dim f As New BELMEVEL.SmartCharts.frmChartsGallery
+        AddHandler f.GetChartData, Sub(s, chart)
+                                       Dim sales As DataTable = New SalesByProduct().GetData("View")
+                                       If sales Is Nothing Then Exit Sub
+                                       For Each item In sales.Rows.Cast(Of DataRow)().GroupBy(Function(r) r("Stock_Item_Name").ToString())
+                                           chart.Series(0).Points.Add(New DevExpress.XtraCharts.SeriesPoint(item.Key, item.Sum(Function(r) Val(r("Quantity_Billed").ToString()))))
+                                       Next
+                                   End Sub
         f.MdiParent = Me
         f.Show()
     End Sub
@@ -1005,9 +1064,9 @@ eh:
         bsiFile.LinksPersistInfo.Clear()
         bsiFile.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiNew, False), L(bbiOpen, False), L(bbiClose, False), L(bbiExit, True)})
         bsiView.LinksPersistInfo.Clear()
-        bsiView.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiGettingStarted, False), L(bbiTaskPane, False), L(bbiTaskPaneHelp, False), L(bbiCalculator, True), L(bbiSmartList, True), L(bbiContacts, False), L(bbiCustomers, False)})
+        bsiView.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiGettingStarted, False), L(bbiTaskPane, False), L(bbiTaskPaneHelp, False), L(bbiCalculator, True), L(bbiSmartList, True), L(bbiSmartCharts, False), L(bbiContacts, False), L(bbiCustomers, False)})
         bsiTools.LinksPersistInfo.Clear()
-        bsiTools.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiFeatures, False), L(bbiConfigure, False), L(bbiSecurity, False), L(bbiPreferences, False), L(BarButtonItem1, True), L(bsiServer, True), L(bsiLicensing, False), L(bsiDataSync, True), L(bbiRestore, True), L(bbiPrintLablePrinting, False), L(bbiPayroll, True)})
+        bsiTools.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiFeatures, False), L(bbiConfigure, False), L(bbiSecurity, False), L(bbiPreferences, False), L(BarButtonItem1, True), L(bsiServer, True), L(bsiLicensing, False), L(bsiDataSync, True), L(bbiRestore, True), L(bbiPrintLablePrinting, False), L(bbiPayroll, True), L(bbiYearEnd, True)})
         BarSubItem6.LinksPersistInfo.Clear()
         BarSubItem6.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bsiOpenInMultipleWindows, False), L(BarMdiChildrenListItem1, True)})
         bsiHelp.LinksPersistInfo.Clear()
