@@ -1743,4 +1743,27 @@ SELECT ID AS StockItemID, CAST('1900-01-01' AS datetime) AS VoucherDate, Opening
 UNION ALL
 SELECT StockItemsID, VoucherDate, Direction * Quantity, CASE WHEN Direction = 1 THEN Rate ELSE 0 END, CASE WHEN Direction = 1 THEN Amount ELSE 0 END, CAST(NULL AS nvarchar(50)) FROM StockVoucherLines WHERE Direction <> 0
 GO
+-- w12b (013 masters M1-M16, part 2): the stock item's group and category (013 StockItem.ParentGroupID/
+-- CategoryID; its units are UnitID/AlternateID); the primary stock group every group sits under
+-- (013 Constants.PRIMARY_STOCK_GROUP_ID = 1, StockGroup.InternalSave).
+ALTER TABLE tblStockItem ADD Parentgroupid int NULL
+GO
+ALTER TABLE tblStockItem ADD Categoryid int NULL
+GO
+SET IDENTITY_INSERT StockGroup ON;
+INSERT INTO StockGroup (StockGroupID, Name, ParentID) VALUES (1, 'Primary', 0)
+SET IDENTITY_INSERT StockGroup OFF
+GO
+-- w12b: the re-order levels of the items (013 frmReorderLevel: lib/Items/GetReorderLevelData.sql, Save) and
+-- the lists its grid names: periods (019 eReOrderPeriod), proportion types, priorities (RangeID).
+CREATE TABLE [Period] (Per_PeriodID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Per_PeriodName nvarchar(50) NULL)
+GO
+CREATE TABLE ProportionType (Proportion_Type_Id int IDENTITY(1,1) NOT NULL PRIMARY KEY, Proportion_Type_Name nvarchar(50) NULL)
+GO
+CREATE TABLE Priority_Type (RangeID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Priority nvarchar(50) NULL)
+GO
+CREATE TABLE tblReorderLevel (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, ItemID int NULL, Per_PeriodID int NULL, ProportionType_Id int NULL, Per_PriorityId int NULL, HighConsumption decimal(18,4) NULL, LowConsumption decimal(18,4) NULL)
+GO
+INSERT INTO [Period] (Per_PeriodName) VALUES ('Days'), ('Months'), ('Weeks'), ('Years')
+GO
 GO
