@@ -223,7 +223,7 @@ Public Class frmVoucher
     ''' cannot be told apart from passing MinValue explicitly.
     ''' </summary>
     Public Sub New(ByVal iVouchersID As Integer, ByVal bMemorizedDocument As Boolean, ByVal bDummyAddMode As Boolean, Optional ByVal MemorizeDate As DateTime = Nothing)
-        Me.New(iVouchersID)
+        Me.New(If(bMemorizedDocument, CInt(CheckNullDecimal(New Global.BELMEVEL.DBMisc().ExecuteQueryReturnField("SELECT VoucherID FROM MemorizedDocuments WHERE ID = @p0", iVouchersID))), iVouchersID))
         IsMemorizedEntry = bMemorizedDocument
         IsDummyAddMode = bDummyAddMode
         If MemorizeDate <> Nothing Then StartDateTime = MemorizeDate
@@ -921,8 +921,10 @@ Public Class frmVoucher
                 AA.List_InventoryAllocations.Add(IA)
             Next
         End If
+        Document.VoucherDate = DTP_VoucherDate.Value.Date
+        If GetPartyAllocationObject() IsNot Nothing Then Document.PartyLedgerID = GetPartyAllocationObject().LedgerID
         Using items As IInventoryAllocation = ChildWindowFactory.GetInventoryAllocationWindow()
-            items.Parameters = New ParamInventoryAllocation With {.AA = AA, .Voucher = Document}
+            items.Parameters = New ParamInventoryAllocation With {.AA = AA, .Voucher = Document, .vtDetails = New VoucherTypeDetails With {.ID = VoucherTypeID, .Name = Text, .ReservedName = Kind}}
             If items.ShowDialog() <> DialogResult.OK Then Return False
         End Using
         ExtraData(rowIndex)("IA") = AA.List_InventoryAllocations
@@ -968,8 +970,21 @@ Public Class frmVoucher
         ShowDebitCreditTotal()
     End Sub
 
+    ''' <summary>
+    ''' Memorizes the voucher on screen (a new one is saved first) as a document to recall, with
+    ''' its name and reminder (MemorizeDocument).
+    ''' </summary>
     Protected Overrides Sub Memorize()
-
+        Dim id As Integer = VouchersID
+        If id = 0 Then
+            IStartSavingVoucher()
+            Save()
+            If Not IsSaved Then Exit Sub
+            id = voucher.PrimaryKeyID
+        End If
+        Using document As New MemorizeDocument With {.Parameters = New ParamMemorize With {.voucher = DRADEREL.Voucher.GetVoucher(id)}}
+            document.ShowDialog(Me)
+        End Using
     End Sub
 
 
@@ -999,7 +1014,9 @@ Public Class frmVoucher
     Private Function PostProcessing(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal AA As AccountingAllocation) As Boolean
     End Function
 
+    ''' <summary>Shows the print preview of the voucher on screen once it is saved.</summary>
     Protected Overrides Sub PreviewVoucher()
+        If IsInEditMode Then Call New VoucherPrintFactory(VouchersID).ShowPreviewDialog()
     End Sub
 
     ''' <summary>
@@ -1009,6 +1026,10 @@ Public Class frmVoucher
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = (Keys.Control Or Keys.A) Then
             If ValidateForm() Then Save()
+            Return True
+        End If
+        If keyData = (Keys.Control Or Keys.M) Then
+            If ValidateForm() Then Memorize()
             Return True
         End If
         Return MyBase.ProcessCmdKey(msg, keyData)
@@ -1164,7 +1185,11 @@ Public Class frmVoucher
                     Return False
                 End If
                 ExtraData(rowIndex) = If(found.Length = 0, Nothing, New Hashtable From {{"LedgerID", CInt(found(0)("ID"))}})
-                If found.Length > 0 Then LoadInventoryAllocationForm(rowIndex, colIndex, GetAccountingAllocationObject(rowIndex))
+                If found.Length > 0 Then
+                    Dim AA As AccountingAllocation = GetAccountingAllocationObject(rowIndex)
+                    AA.LedgerName = sValue
+                    LoadInventoryAllocationForm(rowIndex, colIndex, AA)
+                End If
             Case eCol.DebitAmt, eCol.CreditAmt
                 If sValue <> String.Empty AndAlso Not IsNumeric(sValue) Then Return False
                 grd.SetText(rowIndex, colIndex, sValue)

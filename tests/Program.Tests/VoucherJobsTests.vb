@@ -105,7 +105,7 @@ Public Class VoucherJobsTests
         db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Vendor DN')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Returns DN', 140)",
                    "INSERT INTO VoucherPrefix (VTypeID, Particulars) VALUES (8, 'DN/')", "INSERT INTO VoucherSuffix (VTypeID, Particulars) VALUES (8, '/26')",
                    "INSERT INTO VoucherRestartNumbering (VTypeID, RestartFrom, Particulars, StartingNo) VALUES (8, '2026-12-01', 'Additional', 'auto')",
-                   "INSERT INTO Vouchers (EntityType, VoucherTypesID, VoucherNumber, VoucherDate, Narration) VALUES ('DebitNote', 8, 'DN/7/26', '2026-11-20', 'Numbered DN')")
+                   "INSERT INTO Vouchers (EntityType, VoucherTypesID, VoucherNumber, VoucherDate, Narration, Amount) VALUES ('DebitNote', 8, 'DN/7/26', '2026-11-20', 'Numbered DN', 40)")
         WithMain(Sub(main)
                      Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Debit Note")
                      For Each day As String In New String() {"10/12/2026", "05/12/2026"}
@@ -123,9 +123,10 @@ Public Class VoucherJobsTests
     End Sub
 
     <Fact>
-    Public Sub ASalesVoucherTakesTwoStockItemsOnItsSalesLineAndKeepsThem()
+    Public Sub ASalesVoucherTakesTwoStockItemsOnItsSalesLineAndKeepsThemAndTheNextSaleTakesTheLastRate()
         db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Item Buyer')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Item Sales', 230)",
                    "INSERT INTO tblStockItem (Name) VALUES ('Widget S')", "INSERT INTO tblStockItem (Name) VALUES ('Gadget S')")
+        Dim lastRate As String = Nothing
         Dim type = Sub(g As GridExtensions.DataEntryGrid, row As Integer, col As Integer, text As String)
                        g.CurrentCell.MoveTo(row, col)
                        g.CurrentCell.StartEdit()
@@ -145,9 +146,97 @@ Public Class VoucherJobsTests
                                                                End Sub)), Sub() VoucherEntryTests.Enter(voucher, 2, 3, "Item Sales"))
                      Assert.Equal("130", Grid(voucher)(2, 9).Text)
                      Press(voucher, Keys.Control Or Keys.A)
+
+                     ' The next sale of the item to the party takes its last rate (ItemPrice).
+                     VoucherEntryTests.Enter(voucher, 1, 3, "Item Buyer")
+                     VoucherEntryTests.Enter(voucher, 1, 8, "150")
+                     Answering(Sub(f) f.BeginInvoke(New Action(Sub()
+                                                                   Dim g As GridExtensions.DataEntryGrid = CType(Field(f, "grd"), GridExtensions.DataEntryGrid)
+                                                                   type(g, 1, 1, "Widget S")
+                                                                   lastRate = g(1, 3).Text
+                                                                   type(g, 1, 2, "3")
+                                                                   g.RaiseCurrentCellKeyDown(New KeyEventArgs(Keys.Control Or Keys.A))
+                                                               End Sub)), Sub() VoucherEntryTests.Enter(voucher, 2, 3, "Item Sales"))
+                     Assert.Equal("150", Grid(voucher)(2, 9).Text)
                  End Sub)
+        Assert.Equal("50", lastRate)
         Dim items As String() = db.Query("HomeCo", "SELECT s.Name, i.Quantity, i.Rate, i.Amount, l.Name FROM InventoryAllocation i INNER JOIN Vouchers v ON v.VouchersID = i.VouchersID INNER JOIN tblStockItem s ON s.ID = i.StockItemsID INNER JOIN LEDGER l ON l.ID = i.LedgerID WHERE v.Narration = 'Two items sold' ORDER BY i.InventoryAllocationID").Rows.Cast(Of DataRow)().Select(Function(r) String.Format("{0} {1:0} {2:0} {3:0} {4}", r(0), CDec(r(1)), CDec(r(2)), CDec(r(3)), r(4))).ToArray()
         Assert.Equal(New String() {"Widget S 2 50 100 Item Sales", "Gadget S 1 30 30 Item Sales"}, items)
+    End Sub
+
+    <Fact>
+    Public Sub APrintedVoucherIsPreviewedWithItsLinesAndItsAmountInWords()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Printer Rent')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Printer Cash', 210)")
+        Dim footer As String = Nothing, lines As String = Nothing, shown As Boolean
+        WithMain(Sub(main)
+                     Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Payment")
+                     VoucherEntryTests.Enter(voucher, 1, 3, "Printer Rent")
+                     VoucherEntryTests.Enter(voucher, 1, 8, "1234.50")
+                     VoucherEntryTests.Enter(voucher, 2, 3, "Printer Cash")
+                     VoucherEntryTests.Enter(voucher, 2, 9, "1234.50")
+                     Press(voucher, Keys.Control Or Keys.A)
+                     CType(Field(voucher, "btnPrev"), Button).PerformClick()
+                     Answering(Sub(f)
+                                   Dim page As PrintPreviewControl = CType(Field(f, "PrintPreviewControl1"), PrintPreviewControl)
+                                   shown = page.BackgroundImage IsNot Nothing OrElse page.Document IsNot Nothing
+                                   Dim container As Object = Field(f, "GrdContainer")
+                                   Dim g = Function(name As String) CType(Field(container, name), Syncfusion.Windows.Forms.Grid.GridControl)
+                                   footer = g("gridControl3")(2, 1).Text
+                                   lines = String.Join("|", Enumerable.Range(2, 2).Select(Function(r) g("gridControl2")(r, 1).Text & " " & g("gridControl2")(r, 2).Text & g("gridControl2")(r, 3).Text))
+                                   f.Close()
+                               End Sub, Sub() CType(Field(voucher, "btnPreview"), Button).PerformClick())
+                 End Sub)
+        Assert.True(shown)
+        Assert.Equal("Printer Rent 1,234.50|Printer Cash 1,234.50", lines)
+        Assert.Equal("Amount (in words): Rupees One Thousand Two Hundred and Thirty Four And Fifty Only", footer)
+    End Sub
+
+    <Fact>
+    Public Sub AmountsAreSpelledInThousandsLakhsAndCrores()
+        Dim words As New BELMEVEL.Transaction.Num2Words
+        Assert.Equal("Seventy Five Only", words.Convert(75D))
+        Assert.Equal("Ten Lakh Only", words.Convert(1000000D))
+        Assert.Equal("Two Crore Forty Thousand Five Only", words.Convert(20040005D))
+        Assert.Equal("Rupees Three Hundred And Five Only", words.Convert(300.05D))
+    End Sub
+
+    <Fact>
+    Public Sub AMemorizedVoucherIsRemindedOnTheHomePageAndRecalledAsANewVoucher()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Memo Rent')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Memo Cash', 210)")
+        Dim page As String = Nothing
+        WithMain(Sub(main)
+                     Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Payment")
+                     voucher.Controls.Find("txt_Narration", True).Single().Text = "Memorized rent"
+                     VoucherEntryTests.Enter(voucher, 1, 3, "Memo Rent")
+                     VoucherEntryTests.Enter(voucher, 1, 8, "700")
+                     VoucherEntryTests.Enter(voucher, 2, 3, "Memo Cash")
+                     VoucherEntryTests.Enter(voucher, 2, 9, "700")
+                     Answering(Sub(f)
+                                   CType(Field(f, "txtDocumentName"), Control).Text = "Rent every day"
+                                   CType(Field(f, "cboHowOften"), ComboBox).SelectedIndex = 0
+                                   f.BeginInvoke(New Action(AddressOf CType(Field(f, "ButtonOK"), Button).PerformClick))
+                               End Sub, Sub() Press(voucher, Keys.Control Or Keys.M))
+                     voucher.Close()
+
+                     Dim home As Form = CType(Activator.CreateInstance(GetType(MDIMain).Assembly.GetType("BELMEVEL.UI.frmHomePage")), Form)
+                     home.Show()
+                     page = Field(home, "pageHtml").ToString()
+                     home.Close()
+
+                     Dim list As ListView = main.MdiChildren.OfType(Of TransactionForm)().Single().Controls.OfType(Of ListView)().Single()
+                     list.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "MemorizedDocumentList").Selected = True
+                     Answering(Sub(f)
+                                   Dim rows As DataGridView = CType(Field(f, "DataGridView1"), DataGridView)
+                                   rows.CurrentCell = rows.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(0).Value).StartsWith("Rent every day")).Cells(0)
+                                   f.BeginInvoke(New Action(AddressOf CType(Field(f, "OK_Button"), Button).PerformClick))
+                               End Sub, Sub() GetType(ListView).GetMethod("OnItemActivate", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(list, New Object() {EventArgs.Empty}))
+                     Dim recalled As Form = main.MdiChildren.Single(Function(f) f.GetType().Name = "frmVoucher" AndAlso f.Visible)
+                     Assert.Equal({"Memo Rent", "700", "Memo Cash", "700"}, {Grid(recalled)(1, 3).Text, Grid(recalled)(1, 8).Text, Grid(recalled)(2, 3).Text, Grid(recalled)(2, 9).Text})
+                     Press(recalled, Keys.Control Or Keys.A)
+                 End Sub)
+        Assert.Contains("Rent every day", page)
+        Assert.Equal("700", db.Query("HomeCo", "SELECT m.TotalAmount FROM MemorizedDocuments m INNER JOIN Vouchers v ON v.VouchersID = m.VoucherID WHERE v.Narration = 'Memorized rent'").Rows.Cast(Of DataRow)().Select(Function(r) CDec(r(0)).ToString("0")).Single())
+        Assert.Equal(2, db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Narration = 'Memorized rent'").Rows.Count)
     End Sub
 
     <Fact>

@@ -1,0 +1,126 @@
+Imports System.Reflection
+Imports BELMEVEL
+
+''' <summary>
+''' More of the masters M1-M16 (013) as the masters gallery's factory opens them on HomeCo: the MRP
+''' list's tasks, re-order levels, budgets, the stock item's lists, labels and the ledger's dialogs.
+''' </summary>
+<Collection("Company")>
+Public Class MasterRecordsMoreTests
+    Private ReadOnly db As CompanyDatabaseFixture
+
+    Public Sub New(ByVal fixture As CompanyDatabaseFixture)
+        db = fixture
+    End Sub
+
+    ''' <summary>Clicks the task tagged tag in the screen's common tasks (in its left strip).</summary>
+    Private Shared Sub ClickTask(ByVal screen As Form, ByVal tag As String)
+        Dim box As Dashboard.Windows.Forms.XPTaskBarBoxItem = CType(Field(screen, "tbiCommonTasks"), Dashboard.Windows.Forms.XPTaskBarBoxItem)
+        Assert.True(box.Visible)
+        box.Refresh()
+        Dim item As Dashboard.Windows.Forms.TaskItem = box.TaskItems.Cast(Of Dashboard.Windows.Forms.TaskItem)().Single(Function(i) i.Tag = tag)
+        Dim at As Drawing.RectangleF = item.Bounds
+        GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, New Object() {New MouseEventArgs(MouseButtons.Left, 1, CInt(at.X + 20), CInt(at.Y + at.Height / 2), 0)})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Runs action, answering Yes to every question (or message) shown meanwhile.</summary>
+    Private Shared Sub WithYes(ByVal action As Action)
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim q As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
+                               If q IsNot Nothing Then q.DialogResult = DialogResult.Yes
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MRPListTasksAddAlterAndDeleteAnItemsMRP()
+        db.Execute("HomeCo", "INSERT INTO tblStockItem (Name) VALUES ('MRP Soap')")
+        Dim item As Integer = CInt(db.Query("HomeCo", "SELECT ID FROM tblStockItem WHERE Name = 'MRP Soap'").Rows(0)(0))
+        Dim mrp As Func(Of Object) = Function() db.Query("HomeCo", "SELECT MRP FROM MRP WHERE ItemId = " & item).Rows.Cast(Of DataRow)().Select(Function(r) r(0)).SingleOrDefault()
+        Dim entry As Func(Of Form) = Function() Application.OpenForms.OfType(Of BELMEVEL.Masters.ItemMasterNew)().Single()
+        Dim pick As Action(Of Form) = Sub(list)
+                                          ClickTask(list, "Refresh")
+                                          Dim grd As DataGridView = CType(Field(list, "grd"), DataGridView)
+                                          grd.CurrentCell = grd.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("ItemName").Value) = "MRP Soap").Cells("ItemName")
+                                      End Sub
+        MasterRecordsTests.OnMaster(WID.Masters.Inventory.MRPList,
+            Sub(list)
+                ClickTask(list, "New")
+                CType(Field(entry(), "cmbItem"), ComboBox).SelectedValue = item
+                CType(Field(entry(), "txtMRP"), TextBox).Text = "99.5"
+                CType(Field(entry(), "btnSave"), Button).PerformClick()
+                Assert.Equal(99.5D, CDec(mrp()))
+
+                pick(list)
+                ClickTask(list, "Edit")
+                Assert.Equal(99.5D, CDec(CType(Field(entry(), "txtMRP"), TextBox).Text))
+                CType(Field(entry(), "txtMRP"), TextBox).Text = "120"
+                CType(Field(entry(), "btnSave"), Button).PerformClick()
+                Assert.Equal(120D, CDec(mrp()))
+
+                pick(list)
+                WithYes(Sub() ClickTask(list, "Delete"))
+                Assert.Null(mrp())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub StockItemStoresTheUnitsGroupCategoryAndMRPChosenFromItsLists()
+        db.Execute("HomeCo", "INSERT INTO tblUnitOfMeasurements (sSymbol) VALUES ('Box')", "INSERT INTO tblUnitOfMeasurements (sSymbol) VALUES ('Pcs')",
+                   "INSERT INTO tblStockCategory (Name) VALUES ('Hardware')")
+        Dim idOf As Func(Of String, Integer) = Function(sql) CInt(db.Query("HomeCo", sql).Rows(0)(0))
+        Dim box As Integer = idOf("SELECT iUnitOfMeasureID FROM tblUnitOfMeasurements WHERE sSymbol = 'Box'")
+        Dim pcs As Integer = idOf("SELECT iUnitOfMeasureID FROM tblUnitOfMeasurements WHERE sSymbol = 'Pcs'")
+        Dim hardware As Integer = idOf("SELECT ID FROM tblStockCategory WHERE Name = 'Hardware'")
+        Dim lists As String() = {"cmbUnits", "cmbAltUnit", "cmbUnder", "cmbCategory"}
+        MasterRecordsTests.OnMaster(WID.Masters.Inventory.StockItems,
+            Sub(f)
+                Dim list As Func(Of String, ComboBox) = Function(n) CType(Field(f, n), ComboBox)
+                Press(f, Keys.Alt Or Keys.C)
+                CType(Field(f, "txtName"), Control).Text = "Hinge Set"
+                list("cmbUnits").Text = "Pcs"
+                list("cmbAltUnit").Text = "Box"
+                list("cmbUnder").Text = "Primary"
+                list("cmbCategory").Text = "Hardware"
+                CType(Field(f, "txtMRP"), Control).Text = "45.5"
+                Press(f, Keys.Control Or Keys.A)
+                Dim row As DataRow = db.Query("HomeCo", "SELECT ID, UnitID, AlternateID, Parentgroupid, Categoryid FROM tblStockItem WHERE Name = 'Hinge Set'").Rows(0)
+                Assert.Equal(New Object() {pcs, box, 1, hardware}, New Object() {row(1), row(2), row(3), row(4)})
+                Assert.Equal(45.5D, CDec(db.Query("HomeCo", "SELECT MRP FROM MRP WHERE ItemId = " & CInt(row(0))).Rows(0)(0)))
+
+                Press(f, Keys.Alt Or Keys.C)
+                Assert.All(lists, Sub(n) Assert.Equal(-1, list(n).SelectedIndex))
+                Assert.Equal("", CType(Field(f, "txtMRP"), Control).Text)
+                CType(Field(f, "cmbUnderView"), ComboBox).SelectedValue = row(0)
+                Assert.Equal({"Pcs", "Box", "Primary", "Hardware", "45.5"}, lists.Select(Function(n) list(n).Text).Concat({CType(Field(f, "txtMRP"), Control).Text}).ToArray())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReorderLevelsListTheItemsAndSaveAndDeleteAnItemsLevel()
+        db.Execute("HomeCo", "INSERT INTO tblStockItem (Name) VALUES ('Reorder Nut')", "INSERT INTO Priority_Type (Priority) VALUES ('Urgent')")
+        Dim item As Integer = CInt(db.Query("HomeCo", "SELECT ID FROM tblStockItem WHERE Name = 'Reorder Nut'").Rows(0)(0))
+        Dim level As Func(Of DataRowCollection) = Function() db.Query("HomeCo", "SELECT p.Per_PeriodName, t.Priority FROM tblReorderLevel r LEFT JOIN [Period] p ON p.Per_PeriodID = r.Per_PeriodID LEFT JOIN Priority_Type t ON t.RangeID = r.Per_PriorityId WHERE r.ItemID = " & item).Rows
+        MasterRecordsTests.OnMaster(WID.Masters.Inventory.ReorderLevels,
+            Sub(f)
+                Dim grd As Object = Field(f, "grd")
+                Dim row As Func(Of Integer) = Function() Enumerable.Range(1, CInt(grd.RowCount)).Single(Function(r) CStr(grd.GetCellText(r, 3)) = "Reorder Nut")
+                grd.SetCellValue(row(), 6, "Months")
+                grd.SetCellValue(row(), 9, "Urgent")
+                Press(f, Keys.Control Or Keys.A)
+                Assert.Equal({"Months", "Urgent"}, level().Cast(Of DataRow)().Single().ItemArray)
+                Assert.Equal("Months", CStr(grd.GetCellText(row(), 6)))
+
+                grd.CurrentCell.MoveTo(row(), 6)
+                WithYes(Sub() Press(f, Keys.Alt Or Keys.D))
+                Assert.Equal(0, level().Count)
+            End Sub)
+    End Sub
+End Class
