@@ -53,16 +53,18 @@ Imports Syncfusion.Grid.Grouping
     End Property
 
     ''' <summary>
-    ''' The stock groups (or categories, as the options analyse by) of the stock items, as their
-    ''' items name them (tblStockItem.StockGroupName / StockCategoryName; Primary when none), each
+    ''' The stock groups (or categories, as the options analyse by) of the stock items: the group
+    ''' (category) the item screen gives them (Parentgroupid, Categoryid), else the one the Excel stock
+    ''' item import names (StockGroupName, StockCategoryName), else Primary; each
     ''' with what its items took in (quantity, value) and sent out (quantity, value billed) over the
     ''' options' period, the items under it, and the totals.
     ''' </summary>
     Private Function Putdata() As Collection.StockAnalysis.MainRow
         Dim main As New Collection.StockAnalysis.MainRow With {.StockAnalysisRows = New Collection.StockAnalysis.StockAnalysisRowArrayList}
-        Dim column As String = If(Displayoptions.AnalysisBy = eAnalysisBy.StockCategory, "StockCategoryName", "StockGroupName")
+        Dim sql As String = If(Displayoptions.AnalysisBy = eAnalysisBy.StockCategory, "SELECT s.ID, COALESCE(c.Name, s.StockCategoryName) AS Under FROM tblStockItem s LEFT JOIN tblStockCategory c ON c.ID = s.Categoryid",
+            "SELECT s.ID, COALESCE(g.Name, s.StockGroupName) AS Under FROM tblStockItem s LEFT JOIN StockGroup g ON g.StockGroupID = s.Parentgroupid")
         Dim names As New Dictionary(Of Integer, String)
-        For Each r As DataRow In New DBMisc().GetDataTableSQL("SELECT ID, " & column & " AS Under FROM tblStockItem").Rows
+        For Each r As DataRow In New DBMisc().GetDataTableSQL(sql).Rows
             names(CInt(r("ID"))) = If(IsDBNull(r("Under")) OrElse r("Under").ToString() = "", "Primary", r("Under").ToString())
         Next
         Dim items As DataRow() = ReportsCore.modDeclare.GetStockBalances(Displayoptions.StartDate, Displayoptions.EndDate).Select().Where(Function(r) CDec(r("InQuantity")) <> 0 OrElse CDec(r("OutQuantity")) <> 0).ToArray()
