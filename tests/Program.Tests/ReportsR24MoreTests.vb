@@ -85,16 +85,19 @@ Public Class ReportsR24MoreTests
     Public Sub R28GroupAnalysisSumsTheItemsOfEachStockGroupAndF12NarrowsIt()
         ' The stock group as the Excel stock item import writes it (013 ImportStockItem).
         ReportsR24Tests.db.Execute("StockCo", "UPDATE tblStockItem SET StockGroupName = 'Hardware' WHERE Name = 'Widget A'")
+        ' And as the stock item screen stores it (013 StockItem.ParentGroupID).
+        ReportsR24Tests.db.Execute("StockCo", "INSERT INTO StockGroup (Name, ParentID) VALUES ('Tools', 1)")
+        ReportsR24Tests.db.Execute("StockCo", "UPDATE tblStockItem SET Parentgroupid = (SELECT StockGroupID FROM StockGroup WHERE Name = 'Tools') WHERE Name = 'Gadget B'")
         ReportsR24Tests.WithMain(Sub(main)
                                      Dim report As Form = ReportsR24Tests.Open("CategoryAnalysis")
                                      Dim cols As Integer() = Enumerable.Range(4, 7).ToArray()
-                                     Assert.Equal({"Hardware 10.00 50.00 500.00 7.00 80.00 560.00", "Widget A 10.00 50.00 500.00 7.00 80.00 560.00", "Primary 7.00 100.00 700.00 2.00 200.00 400.00", "Gadget B 7.00 100.00 700.00 2.00 200.00 400.00"},
+                                     Assert.Equal({"Hardware 10.00 50.00 500.00 7.00 80.00 560.00", "Widget A 10.00 50.00 500.00 7.00 80.00 560.00", "Tools 7.00 100.00 700.00 2.00 200.00 400.00", "Gadget B 7.00 100.00 700.00 2.00 200.00 400.00"},
                                                   ReportsR24Tests.Rows(Grid(report, "grd"), cols).Select(Function(r) r.Trim()))
                                      ReportsR24Tests.Customize(main, Sub(dlg)
                                                                          ReportsR24Tests.Period(dlg, New Date(2026, 12, 1), New Date(2026, 12, 31))
                                                                          CType(Field(dlg, "chkShowDetailed"), CheckBox).Checked = False
                                                                      End Sub)
-                                     Assert.Equal({"Hardware 10.00 50.00 500.00 4.00 80.00 320.00", "Primary 5.00 100.00 500.00 2.00 200.00 400.00"}, ReportsR24Tests.Rows(Grid(report, "grd"), cols))
+                                     Assert.Equal({"Hardware 10.00 50.00 500.00 4.00 80.00 320.00", "Tools 5.00 100.00 500.00 2.00 200.00 400.00"}, ReportsR24Tests.Rows(Grid(report, "grd"), cols))
                                      Assert.Equal("Grand Total 15.00 1,000.00 6.00 720.00", String.Join(" ", cols.Select(Function(c) Grid(report, "grdGT")(0, c).Text).Where(Function(t) t <> "")))
                                  End Sub)
     End Sub
