@@ -1857,6 +1857,8 @@ Public Class Voucher
     ''' </summary>
     <Description("")> _
 Public Overrides Sub Delete() Implements IVoucher.Delete
+        ' Kept for Restore Deleted Data before it goes.
+        Global.BELMEVEL.DeletedRecords.KeepVoucher(ID)
         If Not InternalDelete(False) Then Throw New ApplicationException("The voucher could not be deleted.")
     End Sub
 

@@ -23,6 +23,20 @@ Public Class Group
             Return getSortedColumns()
         End Get
     End Property
+    ''' <summary>
+    ''' The groups, each Under the name of its parent (the group whose Symbol is its Parent).
+    ''' </summary>
+    Public Overrides ReadOnly Property DataTable() As DataTable
+        Get
+            Dim dt As DataTable = MyBase.DataTable
+            If dt Is Nothing Then Return Nothing
+            For Each row As DataRow In dt.Rows
+                Dim parent = dt.Rows.Cast(Of DataRow)().FirstOrDefault(Function(p) Not IsDBNull(row("Parent")) AndAlso Convert.ToString(p("Symbol")) = CStr(row("Parent")))
+                If parent IsNot Nothing Then row("Under") = parent("Name")
+            Next
+            Return dt
+        End Get
+    End Property
     Public Overrides Function UniqueIdentifier() As String
         Return ReportFactory.GetAddInAttribute(Me.GetType).SmartList.ID
     End Function

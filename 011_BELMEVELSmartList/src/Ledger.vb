@@ -32,6 +32,22 @@ Public Class Ledger
     Public Overrides Sub DeleteSelectedItem(ByVal dr As DataRow)
         frmSmartList.DeleteAndKeep("LEDGER", "Name", dr("Name Of Ledger"), Name() & ": " & dr("Name Of Ledger").ToString())
     End Sub
+    ''' <summary>
+    ''' The ledgers, each with its address: the first the ledger's address dialog keeps
+    ''' (LedgerAddressDetail of the ledger's ID, its Symbol).
+    ''' </summary>
+    Public Overrides ReadOnly Property DataTable() As DataTable
+        Get
+            Dim dt As DataTable = MyBase.DataTable
+            If dt Is Nothing Then Return Nothing
+            Dim addresses = TPPIAPI.UT.GetDataTable("SELECT LedgerID, Address FROM LedgerAddressDetail ORDER BY LedgerAddressDetailID").Rows.Cast(Of DataRow)()
+            For Each row As DataRow In dt.Rows
+                Dim first = addresses.FirstOrDefault(Function(a) Convert.ToString(a("LedgerID")) = Convert.ToString(row("Symbol")))
+                If IsDBNull(row("Address")) AndAlso first IsNot Nothing Then row("Address") = first("Address")
+            Next
+            Return dt
+        End Get
+    End Property
     Public Overrides Function UniqueIdentifier() As String
         Return ReportFactory.GetAddInAttribute(Me.GetType).SmartList.ID
     End Function

@@ -191,37 +191,26 @@ Imports System.IO
 
 #Region " Deleted records (Restore Deleted Data) "
 	''' <summary>
-	''' The window ID under which the records deleted from the smart lists are kept
-	''' (TRestoreMaster, TRestoreMasterData): RestoreMasters finds this class as "frm" + it.
+	''' The window ID under which the deleted masters are kept (TRestoreMaster,
+	''' TRestoreMasterData): RestoreMasters finds this class as "frm" + it.
 	''' </summary>
-	Friend Const DeletedDataWindowID As String = "SmartList"
+	Friend Const DeletedDataWindowID As String = BELMEVEL.DeletedRecords.MastersWindowID
 
 	''' <summary>
 	''' Deletes the row of the table whose key column holds key, in one transaction with a copy of
-	''' it (as XML) kept for Restore Deleted Data; False when there is no such row.
+	''' it kept for Restore Deleted Data; False when there is no such row.
 	''' </summary>
 	Friend Shared Function DeleteAndKeep(ByVal table As String, ByVal keyColumn As String, ByVal key As Object, ByVal description As String) As Boolean
-		Dim dt As New DataTable(table)
-		Using da As New SqlClient.SqlDataAdapter("SELECT * FROM [" & table & "] WHERE [" & keyColumn & "] = @key", Utility.GetConnectionString())
-			da.SelectCommand.Parameters.AddWithValue("@key", key)
-			da.Fill(dt)
+		Using cn As New SqlClient.SqlConnection(Utility.GetConnectionString())
+			cn.Open()
+			Using tr = cn.BeginTransaction(), delete As New SqlClient.SqlCommand("DELETE FROM [" & table & "] WHERE [" & keyColumn & "] = @key", cn, tr)
+				BELMEVEL.DeletedRecords.KeepMaster(table, keyColumn, key, description, tr)
+				delete.Parameters.AddWithValue("@key", key)
+				If delete.ExecuteNonQuery() = 0 Then Return False
+				tr.Commit()
+				Return True
+			End Using
 		End Using
-		If dt.Rows.Count = 0 Then Return False
-		Dim xml As New StringWriter
-		dt.WriteXml(xml, XmlWriteMode.WriteSchema)
-
-		Dim keep As New BELMEVEL.General.Command("INSERT INTO TRestoreMasterData (WindowID, TableName, Description, RowData, Export) VALUES (@WindowID, @TableName, @Description, @RowData, 1)")
-		keep.Parameters.Add("@WindowID", DeletedDataWindowID)
-		keep.Parameters.Add("@TableName", table)
-		keep.Parameters.Add("@Description", description)
-		keep.Parameters.Add("@RowData", xml.ToString())
-		Dim window As New BELMEVEL.General.Command("UPDATE TRestoreMaster SET Export = 1 WHERE WindowID = @WindowID; " &
-			"INSERT INTO TRestoreMaster (WindowID, Description, Export) SELECT @WindowID, @Description, 1 WHERE NOT EXISTS (SELECT 1 FROM TRestoreMaster WHERE WindowID = @WindowID)")
-		window.Parameters.Add("@WindowID", DeletedDataWindowID)
-		window.Parameters.Add("@Description", "Smart Lists")
-		Dim delete As New BELMEVEL.General.Command("DELETE FROM [" & table & "] WHERE [" & keyColumn & "] = @key")
-		delete.Parameters.Add("@key", key)
-		Return BELMEVEL.General.BaseBrokers.Imports({keep, window, delete})
 	End Function
 
 	Public Function Title() As String Implements IBaseEntity.Title
@@ -241,27 +230,40 @@ Imports System.IO
 	Public Function RestoreCommands(ByVal rows As DataRow()) As BELMEVEL.General.Command() Implements IBaseEntity.RestoreCommands
 		Dim commands As New List(Of BELMEVEL.General.Command)
 		For Each kept As DataRow In rows
-			Dim ds As New DataSet
-			ds.ReadXml(New StringReader(CStr(kept("RowData"))), XmlReadMode.ReadSchema)
-			Dim dt As DataTable = ds.Tables(0)
+			commands.AddRange(InsertCommands(CStr(kept("RowData"))))
+			Dim restored As New BELMEVEL.General.Command("UPDATE TRestoreMasterData SET Export = 0 WHERE ID = @ID")
+			restored.Parameters.Add("@ID", kept("ID"))
+			commands.Add(restored)
+		Next
+		Return commands.ToArray()
+	End Function
+
+	''' <summary>
+	''' Inserts the kept rows (a data set's XML with its schema, a table per table) back into
+	''' their tables with their own keys.
+	''' </summary>
+	Friend Shared Function InsertCommands(ByVal rowData As String) As List(Of BELMEVEL.General.Command)
+		Dim commands As New List(Of BELMEVEL.General.Command)
+		Dim ds As New DataSet
+		ds.ReadXml(New StringReader(rowData), XmlReadMode.ReadSchema)
+		For Each dt As DataTable In ds.Tables
 			' Computed columns of the table cannot be written.
 			Dim schema As New DataTable
 			Using da As New SqlClient.SqlDataAdapter("SELECT * FROM [" & dt.TableName & "] WHERE 1 = 0", Utility.GetConnectionString())
 				da.FillSchema(schema, SchemaType.Source)
 			End Using
 			Dim cols = dt.Columns.Cast(Of DataColumn).Where(Function(c) schema.Columns.Contains(c.ColumnName) AndAlso (schema.Columns(c.ColumnName).AutoIncrement OrElse Not schema.Columns(c.ColumnName).ReadOnly)).ToList()
-			Dim insert As New BELMEVEL.General.Command("SET IDENTITY_INSERT [" & dt.TableName & "] ON; " &
-				"INSERT INTO [" & dt.TableName & "] (" & String.Join(", ", cols.Select(Function(c) "[" & c.ColumnName & "]")) & ") VALUES (" &
-				String.Join(", ", cols.Select(Function(c, i) "@p" & i)) & "); SET IDENTITY_INSERT [" & dt.TableName & "] OFF")
-			For i As Integer = 0 To cols.Count - 1
-				insert.Parameters.Add("@p" & i, dt.Rows(0)(cols(i)))
+			For Each row As DataRow In dt.Rows
+				Dim insert As New BELMEVEL.General.Command("SET IDENTITY_INSERT [" & dt.TableName & "] ON; " &
+					"INSERT INTO [" & dt.TableName & "] (" & String.Join(", ", cols.Select(Function(c) "[" & c.ColumnName & "]")) & ") VALUES (" &
+					String.Join(", ", cols.Select(Function(c, i) "@p" & i)) & "); SET IDENTITY_INSERT [" & dt.TableName & "] OFF")
+				For i As Integer = 0 To cols.Count - 1
+					insert.Parameters.Add("@p" & i, row(cols(i)))
+				Next
+				commands.Add(insert)
 			Next
-			commands.Add(insert)
-			Dim restored As New BELMEVEL.General.Command("UPDATE TRestoreMasterData SET Export = 0 WHERE ID = @ID")
-			restored.Parameters.Add("@ID", kept("ID"))
-			commands.Add(restored)
 		Next
-		Return commands.ToArray()
+		Return commands
 	End Function
 #End Region
 

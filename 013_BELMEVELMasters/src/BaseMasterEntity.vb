@@ -111,6 +111,8 @@ End Sub
     ''' </summary>
     Protected Sub ExecuteIDCommand(ByVal command As CommandOperation)
         Dim deleting As Boolean = command = CommandOperation.DeleteByKey OrElse command = CommandOperation.RaiseDeleteEvent
+        ' A stored record is kept for Restore Deleted Data before it goes.
+        If deleting AndAlso LoadedFromView AndAlso Row.RowState <> DataRowState.Added Then KeepMaster(mView.TableName, mView.PrimaryKeyFieldName, PrimaryKey, [GetType]().Name & ": " & Name, MasterTransaction.Transaction)
         If deleting AndAlso Row IsNot Nothing AndAlso Row.RowState <> DataRowState.Detached Then Row.Delete()
         mView.UpdateBaseView(Me)
         If deleting Then mView.ChildList.Remove(Me)

@@ -1639,3 +1639,17 @@ GO
 -- (GetFieldCaption of its display fields ITEM.Part_No, ITEM.Name).
 ALTER PROCEDURE Smart_List_Barcode_GetItems AS SELECT Part_No AS [Part No], Name FROM ITEM
 GO
+-- w19t (011 smart lists, restore): the ledger and group lists' Symbol is the record's ID (as the other
+-- lists' Symbol), the group list's Parent the parent group's Symbol (the lists add the addresses and
+-- the parent's name); a voucher deleted from the voucher window kept for Restore Deleted Data (TCHBU:
+-- its number and its rows as XML).
+ALTER TABLE LEDGER DROP COLUMN Symbol
+GO
+ALTER TABLE LEDGER ADD Symbol AS CAST(ID AS nvarchar(50))
+GO
+ALTER TABLE [Group] DROP COLUMN Symbol, Parent
+GO
+ALTER TABLE [Group] ADD Symbol AS CAST(GroupID AS nvarchar(50)), Parent AS CAST(NULLIF(ParentID, 0) AS nvarchar(50))
+GO
+ALTER TABLE TCHBU ADD VoucherNumber nvarchar(50) NULL, RowData nvarchar(max) NULL
+GO

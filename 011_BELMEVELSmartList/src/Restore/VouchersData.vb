@@ -1,5 +1,3 @@
-Imports System.Data.SqlClient
-
 ''' <summary>
 ''' The deleted vouchers kept for restoring (table TCHBU).
 ''' </summary>
@@ -8,20 +6,19 @@ Public NotInheritable Class VouchersData
     End Sub
 
     ''' <summary>
-    ''' Marks the vouchers chosen in the table (Export ticked) for restoring; the number marked.
+    ''' Puts back the vouchers chosen in the table (Export ticked) with their lines, each marked
+    ''' restored in the same transaction; the number put back.
     ''' </summary>
     Public Shared Function InsertVouchers(ByVal dtUpdate As DataTable) As Integer
         Dim count As Integer = 0
-        Using cn As New SqlConnection(SqlClientConnectionString(GetDatabase()))
-            cn.Open()
-            For Each dr As DataRow In dtUpdate.Rows
-                If dr.RowState = DataRowState.Deleted OrElse IsDBNull(dr("Export")) OrElse Not CBool(dr("Export")) Then Continue For
-                Using cmd As New SqlCommand("UPDATE TCHBU SET Export = 1 WHERE ID = @ID", cn)
-                    cmd.Parameters.AddWithValue("@ID", dr("ID"))
-                    count += cmd.ExecuteNonQuery()
-                End Using
-            Next
-        End Using
+        For Each dr As DataRow In dtUpdate.Rows
+            If dr.RowState = DataRowState.Deleted OrElse IsDBNull(dr("Export")) OrElse Not CBool(dr("Export")) OrElse IsDBNull(dr("RowData")) Then Continue For
+            Dim commands = frmSmartList.InsertCommands(CStr(dr("RowData")))
+            Dim restored As New BELMEVEL.General.Command("UPDATE TCHBU SET Export = 0 WHERE ID = @ID")
+            restored.Parameters.Add("@ID", dr("ID"))
+            commands.Add(restored)
+            If BELMEVEL.General.BaseBrokers.Imports(commands.ToArray()) Then count += 1
+        Next
         Return count
     End Function
 End Class
