@@ -535,6 +535,7 @@ Partial Public Class CompanyAccount
     ''' </summary>
     Friend Sub OpenCompany()
         gCompany.Database = CompanyDatabaseName(m_DatabaseLocation)
+        gCompanyName = If(String.IsNullOrEmpty(Name), gCompany.Database, Name)
         If DatabaseConnectionString Is Nothing Then DatabaseConnectionString = "Data Source=" & m_DatabaseLocation
         SQLServerDatabaseConnectionString = SqlClientConnectionString(m_DatabaseLocation)
         Connection()
