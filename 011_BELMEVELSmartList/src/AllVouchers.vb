@@ -34,6 +34,15 @@ Public Class AllVouchers
       Return Nothing
   End Function
 
+  ''' <summary>
+  ''' Deletes the voucher of the row's line (VID), kept for Restore Deleted Data; a voucher
+  ''' already deleted through another of its lines is passed over.
+  ''' </summary>
+  Public Overrides Sub DeleteSelectedItem(ByVal dr As DataRow)
+      Dim v = DRADEREL.Voucher.GetVoucher(CInt(dr("VID")))
+      If v IsNot Nothing Then v.Delete()
+  End Sub
+
   Public Overrides Function UniqueIdentifier() As String
       Return ReportFactory.GetAddInAttribute(Me.GetType).SmartList.ID
   End Function

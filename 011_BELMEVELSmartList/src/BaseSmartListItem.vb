@@ -22,8 +22,8 @@ Public MustInherit Class BaseSmartListItem
     Public MustOverride Function UniqueIdentifier() As String Implements Reports.Report.UniqueIdentifier
 
     ''' <summary>
-    ''' Lists whose rows are master records (ledgers, brands) override it to delete the row's
-    ''' record; for the others deleting a row only takes it off the grid.
+    ''' Lists whose rows are master records or voucher lines override it to delete the row's
+    ''' record or voucher; for the others deleting a row only takes it off the grid.
     ''' </summary>
     Public Overridable Sub DeleteSelectedItem(ByVal dr As DataRow)
     End Sub

@@ -25,6 +25,12 @@ Public Class CostCategory
             Return getSortedColumns()
         End Get
     End Property
+    ''' <summary>
+    ''' Deletes the row's cost category (its Symbol is the ID), kept for Restore Deleted Data.
+    ''' </summary>
+    Public Overrides Sub DeleteSelectedItem(ByVal dr As DataRow)
+        frmSmartList.DeleteAndKeep("CostCategory", "CostCategoryID", dr("Symbol"), Name() & ": " & dr("Name").ToString())
+    End Sub
     Public Overrides Function UniqueIdentifier() As String
         Return ReportFactory.GetAddInAttribute(Me.GetType).SmartList.ID
     End Function

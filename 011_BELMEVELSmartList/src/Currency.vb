@@ -25,6 +25,12 @@ Public Class Currency
             Return getSortedColumns()
         End Get
     End Property
+    ''' <summary>
+    ''' Deletes the row's currency (its Symbol is the name), kept for Restore Deleted Data.
+    ''' </summary>
+    Public Overrides Sub DeleteSelectedItem(ByVal dr As DataRow)
+        frmSmartList.DeleteAndKeep("tblCurrency", "Currency_Name", dr("Symbol"), Name() & ": " & dr("Symbol").ToString())
+    End Sub
     Public Overrides Function UniqueIdentifier() As String
         Return ReportFactory.GetAddInAttribute(Me.GetType).SmartList.ID
     End Function

@@ -37,6 +37,12 @@ Public Class Group
             Return dt
         End Get
     End Property
+    ''' <summary>
+    ''' Deletes the row's group (its Symbol is the ID), kept for Restore Deleted Data.
+    ''' </summary>
+    Public Overrides Sub DeleteSelectedItem(ByVal dr As DataRow)
+        frmSmartList.DeleteAndKeep("Group", "GroupID", dr("Symbol"), Name() & ": " & dr("Name").ToString())
+    End Sub
     Public Overrides Function UniqueIdentifier() As String
         Return ReportFactory.GetAddInAttribute(Me.GetType).SmartList.ID
     End Function

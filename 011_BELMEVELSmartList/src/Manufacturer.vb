@@ -25,6 +25,12 @@ Public Class Manufacturer
             Return getSortedColumns()
         End Get
     End Property
+    ''' <summary>
+    ''' Deletes the row's manufacturer (its Symbol is the ID), kept for Restore Deleted Data.
+    ''' </summary>
+    Public Overrides Sub DeleteSelectedItem(ByVal dr As DataRow)
+        frmSmartList.DeleteAndKeep("tblManufacturer", "ID", dr("Symbol"), Name() & ": " & dr("Name").ToString())
+    End Sub
     Public Overrides Function UniqueIdentifier() As String
         Return ReportFactory.GetAddInAttribute(Me.GetType).SmartList.ID
     End Function

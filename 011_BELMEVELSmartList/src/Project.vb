@@ -25,6 +25,12 @@ Public Class Project
             Return getSortedColumns()
         End Get
     End Property
+    ''' <summary>
+    ''' Deletes the row's project, kept for Restore Deleted Data.
+    ''' </summary>
+    Public Overrides Sub DeleteSelectedItem(ByVal dr As DataRow)
+        frmSmartList.DeleteAndKeep("Project", "ID", dr("ID"), Name() & ": " & dr("Name").ToString())
+    End Sub
     Public Overrides Function UniqueIdentifier() As String
         Return ReportFactory.GetAddInAttribute(Me.GetType).SmartList.ID
     End Function
