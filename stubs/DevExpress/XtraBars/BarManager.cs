@@ -50,7 +50,17 @@ namespace DevExpress.XtraBars
         }
 
         public void BeginInit() { initializing = true; }
-        public void EndInit() { initializing = false; PlaceDockControls(); Rebuild(); }
+        /// <summary>
+        /// The dock controls go behind the form's other controls, so the bars take the form's
+        /// edges before the docked panels and grids (as the designer's Controls.Add of a control
+        /// already there sends it to the back).
+        /// </summary>
+        public void EndInit()
+        {
+            initializing = false; PlaceDockControls(); Rebuild();
+            foreach (BarDockControl c in DockControls)
+                if (c.Parent == form) c.SendToBack();
+        }
 
         private void PlaceDockControls()
         {

@@ -38,5 +38,17 @@ namespace DevExpress.XtraBars.Ribbon
 
         public void BeginInit() { }
         public void EndInit() { }
+
+        /// <summary>
+        /// Controls laid over the ribbon (a form's View combo) stay over it: when the form is
+        /// shown, its controls are stacked again in their order (Mono stacks child windows in the
+        /// order it makes them, which leaves the ribbon, made last, on top).
+        /// </summary>
+        protected override void OnParentChanged(System.EventArgs e)
+        {
+            base.OnParentChanged(e);
+            var form = Parent as Form;
+            if (form != null) form.Shown += (s, a) => { for (int i = form.Controls.Count; i > 0; i--) form.Controls[form.Controls.Count - 1].BringToFront(); };
+        }
     }
 }
