@@ -1780,3 +1780,10 @@ ALTER TABLE [Group] ADD Symbol AS CAST(GroupID AS nvarchar(50)), Parent AS CAST(
 GO
 ALTER TABLE TCHBU ADD VoucherNumber nvarchar(50) NULL, RowData nvarchar(max) NULL
 GO
+-- w17b (001 reports R24-R46, more): the ageing styles the stock ageing options list
+-- (001 DlgCRStockAgeing.FillAgeingStyleCombo): the one the report ages by (Datas.StockAgeingAnalysisManager).
+CREATE PROCEDURE spAPReportsGetAgeingStyleInfo AS SELECT 1 AS StyleID, 'Days: 0-30, 31-60, 61-90, 91-180, over 180' AS AgeingName
+GO
+-- w17b: the stock items as the excise stock register's options list them (001 DlgCRExciseStockRegister: T_STOCKITEM).
+CREATE VIEW T_STOCKITEM AS SELECT ID AS StockItemID, Name AS ItemName FROM tblStockItem
+GO
