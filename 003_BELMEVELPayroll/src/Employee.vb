@@ -6,11 +6,25 @@ Partial Public Class Employee
     Inherits BaseMasterEntity
     Implements IEmployee
 
+    ''' <summary>The employee of row (EmployeeMaster's EmpID and FullName).</summary>
     Public Sub New(ByVal view As EmployeeView, ByVal row As DataRow)
 
         MyBase.New(view)
 
+        m_view = view
+        m_EmpID = CInt(row("EmpID"))
+        Me.MasterName = CStr(row("FullName"))
+
     End Sub
+
+    Private m_EmpID As Integer
+
+    ''' <summary>The employee's EmpID (0 for one not read from EmployeeMaster).</summary>
+    Public Overrides ReadOnly Property PrimaryKey() As Integer
+        Get
+            Return m_EmpID
+        End Get
+    End Property
 
     ''' <summary>
     ''' Keeps the view so that View and GetView can return it.

@@ -242,6 +242,18 @@ Friend Class frmAttendanceDateWise
         dt.Columns.Add(New DataColumn("Date"))
         dt.Columns.Add(New DataColumn("Parameter"))
         dt.Columns.Add(New DataColumn("EmployeeName"))
+        ' What a day shows and takes (Absent ticked, times as hh:mm), and, under the names
+        ' CustomizeGrid reads, the same values.
+        dt.Columns.Add(New DataColumn(Absent, GetType(Boolean)))
+        dt.Columns.Add(New DataColumn(InTime))
+        dt.Columns.Add(New DataColumn(OutTime))
+        dt.Columns.Add(New DataColumn(TotalWorkingHours))
+        dt.Columns.Add(New DataColumn(UnitsProducedSold))
+        dt.Columns.Add(New DataColumn("DayIsHoliday", GetType(Boolean)))
+        dt.Columns.Add(New DataColumn("InTime", GetType(String), "[" & InTime & "]"))
+        dt.Columns.Add(New DataColumn("OutTime", GetType(String), "[" & OutTime & "]"))
+        dt.Columns.Add(New DataColumn("WorkingHours", GetType(String), "[" & TotalWorkingHours & "]"))
+        dt.Columns.Add(New DataColumn("UnitsProduced", GetType(String), "[" & UnitsProducedSold & "]"))
 
         Dim lst As List(Of IEmployee) = GetSelectedEmployees()
         For Each emp As IEmployee In lst
@@ -269,6 +281,8 @@ Friend Class frmAttendanceDateWise
                 ' from being filled or saved.
                 drDay("Parameter") = "Work Days "
                 drDay("EmployeeName") = emp.Name
+                drDay("DayIsHoliday") = s.DayIsHoliday
+                FillStoredDay(drDay, table, day)
                 StoreEmployeeData(emp, s)
 
                 dt.Rows.Add(drDay)
@@ -322,6 +336,18 @@ Friend Class frmAttendanceDateWise
         Next
     End Sub
 
+    ''' <summary>What is stored for day (rows of the employee's month, stored): absent when
+    ''' unpaid, the in and out time and the hours between.</summary>
+    Private Sub FillStoredDay(ByVal drDay As DataRow, ByVal stored As DataTable, ByVal day As DateTime)
+        Dim found As DataRow = stored.Rows.Cast(Of DataRow)().FirstOrDefault(Function(r) Convert.ToDateTime(r("Dated")).Date = day)
+        If found Is Nothing Then Return
+        drDay(Absent) = Not IsDBNull(found("Result")) AndAlso Convert.ToDecimal(found("Result")) = 0
+        If IsDBNull(found("InTime")) OrElse IsDBNull(found("OutTime")) Then Return
+        drDay(InTime) = Convert.ToDateTime(found("InTime")).ToString("HH:mm")
+        drDay(OutTime) = Convert.ToDateTime(found("OutTime")).ToString("HH:mm")
+        drDay(TotalWorkingHours) = (Convert.ToDateTime(found("OutTime")) - Convert.ToDateTime(found("InTime"))).TotalHours.ToString("0.##")
+    End Sub
+
     ''' <summary>
     ''' The key strings here must match the ones GetExtraInfo uses in IsWeeklyOff and
     ''' SaveAttendanceDetails.
@@ -350,9 +376,8 @@ Friend Class frmAttendanceDateWise
     End Sub
 
     ''' <summary>
-    ''' TryCast returns Nothing when the employee does not implement IEmployeeClassDetails, and
-    ''' CustomizeGrid reads CompanyClassID from the result, so every listed employee must implement
-    ''' it.
+    ''' TryCast returns Nothing when the employee does not implement IEmployeeClassDetails; CustomizeGrid
+    ''' then takes class 0 (no class).
     ''' </summary>
     Private Function StoreEmployeeClassDetails(ByVal emp As IEmployee) As IEmployeeClassDetails
         Return TryCast(emp, IEmployeeClassDetails)
@@ -391,7 +416,7 @@ Friend Class frmAttendanceDateWise
 
                 Dim curEmp As IEmployee = GetEmployee(parentID)
                 Dim cd As IEmployeeClassDetails = StoreEmployeeClassDetails(curEmp)
-                Dim classId As Integer = cd.CompanyClassID
+                Dim classId As Integer = If(cd Is Nothing, 0, cd.CompanyClassID)
                 Dim weekdayName As DayOfWeek = Convert.ToDateTime(dr("Date")).DayOfWeek
                 Dim WorkHoursAccesor As New AttendanceWorkHoursAccessor(classId, weekdayName)
                 If dr("DayIsHoliday") = False Then
@@ -440,6 +465,10 @@ Friend Class frmAttendanceDateWise
         End If
     End Sub
 
+    ''' <summary>
+    ''' Stores each listed employee's days (the "Work Days " rows) in place of what was stored for them:
+    ''' a day ticked Absent unpaid, any other paid (Attendance.InsertDailyAttendance).
+    ''' </summary>
     Private Sub SaveAttendance()
 
         If (Not IsValid()) Then
@@ -447,53 +476,24 @@ Friend Class frmAttendanceDateWise
             Exit Sub
         End If
 
-        Dim attindanceid As Integer
-        Dim drAttendance As IDataReader
-        Dim mark As Int32
-
-        'pass Enum value for employee
-        SetMarkType(eEmp.allEmployee, mark)
-
-        Dim SelectedEmployeeId As Integer
-        ' The selected employee takes precedence over the group, and with neither selected all
-        ' employees are marked.
-        If Not cEmp Is Nothing Then
-            SelectedEmployeeId = cEmp.ID
-        ElseIf Not cG Is Nothing Then
-            SelectedEmployeeId = cG.ID
-        Else
-            SelectedEmployeeId = eEmp.allEmployee
-        End If
-        SetMarkType(Convert.ToInt32(SelectedEmployeeId), mark)
-
-        drAttendance = (New AttendanceAccessor(0, SelectedEmployeeId, mark, dtMonthYear.Value.Month, dtMonthYear.Value.Year, GetUserID, DateTime.Now, -1)).UpdateAttendanceNew()
-
-        While drAttendance.Read
-            attindanceid = Integer.Parse(drAttendance("ID").ToString())
-
-            Dim parentID As Integer = 0
-            For Each dr As DataRow In dt.Rows
-
-                StoreDataTable = dt
-                If Object.Equals(dr("ParentID"), DBNull.Value) Then
-                    parentID = Convert.ToInt32(parentID)
-                Else
-                    parentID = Convert.ToInt32(dr("ParentID"))
-                End If
-
-
-                SetMarkType(Convert.ToInt32(SelectedEmployeeId), mark)
-
-                Dim result As Decimal = 0
-
-                SaveAttendanceDetails(ValleVik.IsSalaryOnProductionBasis, dr, result, mark, parentID)
-            Next dr
-
-        End While
-        drAttendance.Close()
+        Dim mark As Enums.eMarkType
+        Dim attendance As New BELMEVEL.Payroll.Attendance()
+        StoreDataTable = dt
+        For Each dr As DataRow In dt.Rows
+            If dr("Parameter").ToString() <> "Work Days " Then Continue For
+            Dim parentID As Integer = Convert.ToInt32(dr("ParentID"))
+            Dim day As DateTime = Convert.ToDateTime(dr("Date"))
+            Dim isAbsent As Boolean = Not IsDBNull(dr(Absent)) AndAlso CBool(dr(Absent))
+            SetMarkType(parentID, mark)
+            Dim dailyID As Object = PayrollQuery.Scalar("SELECT ID FROM D_Attendance_Daily WHERE EMP_ID = @P0 AND Dated = @P1", parentID, day)
+            If dailyID IsNot Nothing Then attendance.DeleteAttendanceDetails(CInt(dailyID))
+            attendance.InsertDailyAttendance(day, parentID, If(isAbsent, 0, 1), 0, False, If(isAbsent, 1, 0), 0, 0, False, ValleVik.IsSalaryOnProductionBasis, 0, 0)
+            dailyID = PayrollQuery.Scalar("SELECT ID FROM D_Attendance_Daily WHERE EMP_ID = @P0 AND Dated = @P1", parentID, day)
+            SaveAttendanceDetails(ValleVik.IsSalaryOnProductionBasis, dr, If(isAbsent, 0, 1), mark, parentID, CInt(dailyID))
+        Next dr
     End Sub
 
-    Private Sub SaveAttendanceDetails(ByVal IsSalaryOnProductionBasis As Boolean, ByVal dr As DataRow, ByVal result As Decimal, ByVal mark As Enums.eMarkType, ByVal parentID As Int32)
+    Private Sub SaveAttendanceDetails(ByVal IsSalaryOnProductionBasis As Boolean, ByVal dr As DataRow, ByVal result As Decimal, ByVal mark As Enums.eMarkType, ByVal parentID As Int32, ByVal dailyID As Integer)
 
 
         Dim attendanceAccessorChild As IAttendanceDtlNewAccesor
@@ -506,8 +506,8 @@ Friend Class frmAttendanceDateWise
 
                 ' In time, out time and work hours come from the WORK-HOURS-OBJ object, not from
                 ' the row; only Date and UnitsProduced come from the row, and UnitsProduced must
-                ' hold a number for CDec.
-                attendanceAccessorChild = New AttendanceDtlNewAccesor(parentID, Convert.ToDateTime(dr("Date")), obj.InTime, obj.OutTime, obj.WorkHours, GetUserID, -1, mark, -1, -1, CDec(dr("UnitsProduced")))
+                ' hold a number for CDec. They are stored under the day's attendance record.
+                attendanceAccessorChild = New AttendanceDtlNewAccesor(dailyID, Convert.ToDateTime(dr("Date")), obj.InTime, obj.OutTime, obj.WorkHours, GetUserID, -1, mark, -1, -1, CDec(dr("UnitsProduced")))
 
                 attendanceAccessorChild.Save()
             End If

@@ -24,8 +24,8 @@ Namespace Global.LordaDex.Payroll
                 m_Listed.Add(cEmp)
             Else
                 Dim view As New BELMEVEL.Payroll.EmployeeView(True)
-                For i As Integer = 0 To view.Count - 1
-                    m_Listed.Add(CType(view.GetEntity(i), BELMEVEL.Payroll.IEmployee))
+                For Each row As DataRow In view.FillEmployee_All().Rows
+                    m_Listed.Add(New BELMEVEL.Payroll.Employee(view, row))
                 Next
             End If
             Return m_Listed

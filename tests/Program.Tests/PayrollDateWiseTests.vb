@@ -1,0 +1,50 @@
+Imports System.Reflection
+Imports BELMEVEL.UI
+
+''' <summary>Date-wise attendance, opened from Tools > Payroll as the program opens it.</summary>
+<Collection("Company")>
+Public Class PayrollDateWiseTests
+    Private ReadOnly db As CompanyDatabaseFixture
+
+    Public Sub New(ByVal fixture As CompanyDatabaseFixture)
+        db = fixture
+    End Sub
+
+    <Fact>
+    Public Sub DateWiseAttendanceStoresEveryEmployeesDaysOfTheMonth()
+        db.Execute("HomeCo", "INSERT INTO EmployeeMaster (EmployeeID, FullName) VALUES ('D-1', 'Dev Patil'), ('D-2', 'Dia Shah')")
+        Dim dev As Integer = CInt(db.Query("HomeCo", "SELECT EmpID FROM EmployeeMaster WHERE FullName = 'Dev Patil'").Rows(0)(0))
+        Dim dia As Integer = CInt(db.Query("HomeCo", "SELECT EmpID FROM EmployeeMaster WHERE FullName = 'Dia Shah'").Rows(0)(0))
+        Dim main As MDIMain = MDIMain.DefInstance
+        Dim yes As New Timer With {.Interval = 200}
+        AddHandler yes.Tick, Sub()
+                                 Dim q As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
+                                 If q IsNot Nothing Then q.DialogResult = DialogResult.Yes
+                             End Sub
+        Try
+            main.Show()
+            yes.Start()
+            Dim f As Form = PayrollGalleryTests.OpenFromGallery(main, "Date-wise Attendance")
+            Dim month As DateTimePicker = CType(Field(f, "dtMonthYear"), DateTimePicker)
+            month.Value = New Date(2026, 2, 1)
+            Raise(month, "OnValidating", New ComponentModel.CancelEventArgs())
+            Dim days As DataTable = CType(CType(Field(f, "grd"), DevExpress.XtraGrid.GridControl).DataSource, DataTable)
+            days.Select("ParentID = '" & dia & "' AND Parameter = 'Work Days '")(4)("Absent") = True
+            Dim save As LinkLabel = CType(Field(f, "NavBarControl1"), Control).Controls.OfType(Of LinkLabel)().First(Function(l) l.Text = "Save")
+            Raise(save, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(save.Links(0)))
+        Finally
+            yes.Dispose()
+            main.Hide()
+            main.Dispose()
+        End Try
+        Dim stored As Func(Of Integer, String) = Function(emp) String.Join(" ", db.Query("HomeCo", "SELECT COUNT(*), SUM(RESULT) FROM D_Attendance_Daily WHERE EMP_ID = " & emp).Rows(0).ItemArray.Select(Function(v) CDec(v).ToString("0")))
+        Assert.Equal("28 28", stored(dev))
+        Assert.Equal("28 27", stored(dia))
+        Assert.Equal(New Date(2026, 2, 5), CDate(db.Query("HomeCo", "SELECT Dated FROM D_Attendance_Daily WHERE RESULT = 0 AND EMP_ID = " & dia).Rows.Cast(Of DataRow)().Single()(0)))
+    End Sub
+
+    ''' <summary>Runs control c's protected handler name (as the user's action raises it).</summary>
+    Private Shared Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
+        c.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {e})
+    End Sub
+End Class
