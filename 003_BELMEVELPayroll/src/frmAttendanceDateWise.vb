@@ -371,8 +371,13 @@ Friend Class frmAttendanceDateWise
         Return dayName = [Enum].Parse(GetType(DayOfWeek), emp.GetExtraInfo("OFF-DAYNAME").ToString())
     End Function
 
+    ''' <summary>Binds the table; its helper columns (the employee's ID, the holiday flag and the day's
+    ''' values under the names CustomizeGrid reads) are not shown.</summary>
     Private Sub UpdateDataSource()
         grd.DataSource = dt
+        For Each name As String In New String() {"ParentID", "DayIsHoliday", "InTime", "OutTime", "WorkingHours", "UnitsProduced"}
+            If GridView1.Columns(name) IsNot Nothing Then GridView1.Columns(name).Visible = False
+        Next
     End Sub
 
     ''' <summary>
