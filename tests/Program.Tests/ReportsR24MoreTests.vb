@@ -80,4 +80,120 @@ Public Class ReportsR24MoreTests
                                      Assert.Equal({"Outstanding Sales Orders", "Widget A 8-Dec-2026 SO-1 Customer Alpha 10.00 10.00 80.00 800.00", "Total 10.00 10.00 800.00"}, ReportsR24Tests.Rows(Grid(report, "grd"), cols))
                                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub R28GroupAnalysisSumsTheItemsOfEachStockGroupAndF12NarrowsIt()
+        ' The stock group as the Excel stock item import writes it (013 ImportStockItem).
+        ReportsR24Tests.db.Execute("StockCo", "UPDATE tblStockItem SET StockGroupName = 'Hardware' WHERE Name = 'Widget A'")
+        ' And as the stock item screen stores it (013 StockItem.ParentGroupID).
+        ReportsR24Tests.db.Execute("StockCo", "INSERT INTO StockGroup (Name, ParentID) VALUES ('Tools', 1)")
+        ReportsR24Tests.db.Execute("StockCo", "UPDATE tblStockItem SET Parentgroupid = (SELECT StockGroupID FROM StockGroup WHERE Name = 'Tools') WHERE Name = 'Gadget B'")
+        ReportsR24Tests.WithMain(Sub(main)
+                                     Dim report As Form = ReportsR24Tests.Open("CategoryAnalysis")
+                                     Dim cols As Integer() = Enumerable.Range(4, 7).ToArray()
+                                     Assert.Equal({"Hardware 10.00 50.00 500.00 7.00 80.00 560.00", "Widget A 10.00 50.00 500.00 7.00 80.00 560.00", "Tools 7.00 100.00 700.00 2.00 200.00 400.00", "Gadget B 7.00 100.00 700.00 2.00 200.00 400.00"},
+                                                  ReportsR24Tests.Rows(Grid(report, "grd"), cols).Select(Function(r) r.Trim()))
+                                     ReportsR24Tests.Customize(main, Sub(dlg)
+                                                                         ReportsR24Tests.Period(dlg, New Date(2026, 12, 1), New Date(2026, 12, 31))
+                                                                         CType(Field(dlg, "chkShowDetailed"), CheckBox).Checked = False
+                                                                     End Sub)
+                                     Assert.Equal({"Hardware 10.00 50.00 500.00 4.00 80.00 320.00", "Tools 5.00 100.00 500.00 2.00 200.00 400.00"}, ReportsR24Tests.Rows(Grid(report, "grd"), cols))
+                                     Assert.Equal("Grand Total 15.00 1,000.00 6.00 720.00", String.Join(" ", cols.Select(Function(c) Grid(report, "grdGT")(0, c).Text).Where(Function(t) t <> "")))
+                                 End Sub)
+    End Sub
+
+    ''' <summary>The report windows not named frm* are in the gallery and open (the printed ones in their preview, closed here) without an exception.</summary>
+    <Fact>
+    Public Sub TheGalleryListsAndOpensTheReportWindowsOfAnyName()
+        Dim names As New List(Of String)
+        For Each item As ListViewItem In CType(Field(New BELMEVEL.UI.ReportForm(), "lvReports"), ListView).Items
+            names.Add(item.Text)
+        Next
+        Dim others As String() = {"CenvatRule7Input", "DutyPayableReport", "DutyPayableToCentralExcise", "DutyRecivableReport", "ExciseFormRG23D", "StockLedgerForCaptiveUse"}
+        Assert.Empty(others.Except(names))
+        Dim failed As New List(Of String)
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToArray()
+                                       box.Close()
+                                   Next
+                               End Sub
+        timer.Start()
+        ReportsR24Tests.WithMain(Sub(main)
+                                     For Each name As String In others
+                                         Try
+                                             Dim report As Form = ReportsR24Tests.Open(name)
+                                             If report IsNot Nothing Then report.Close()
+                                         Catch ex As Exception
+                                             failed.Add(name & ": " & ex.ToString())
+                                         End Try
+                                     Next
+                                 End Sub)
+        timer.Dispose()
+        Assert.Empty(failed)
+    End Sub
+
+    <Fact>
+    Public Sub R26ItemMonthlySummaryShowsEachMonthsMovementAndF12SetsThePeriod()
+        ReportsR24Tests.WithMain(Sub(main)
+                                     Dim report As Form = ReportsR24Tests.Open("StockItemMonthlySummary")
+                                     Assert.Equal("Stock Item Monthly Summary: Gadget B", report.Text)
+                                     Dim cols As Integer() = Enumerable.Range(1, 7).ToArray()
+                                     Assert.Equal({"December 2026 5.00 500.00 2.00 186.67 13.00 1,213.33", "January 2027 2.00 200.00 0.00 0.00 15.00 1,411.76", "Grand Total 7.00 700.00 2.00 186.67"}, ReportsR24Tests.Rows(Grid(report, "grd"), cols))
+                                     ReportsR24Tests.Customize(main, Sub(dlg) ReportsR24Tests.Period(dlg, New Date(2026, 12, 1), New Date(2026, 12, 31)))
+                                     Assert.Equal({"December 2026 5.00 500.00 2.00 186.67 13.00 1,213.33", "Grand Total 5.00 500.00 2.00 186.67"}, ReportsR24Tests.Rows(Grid(report, "grd"), cols))
+                                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub R30StockAgeingSplitsTheStockOnHandByAgeFirstInFirstOut()
+        ReportsR24Tests.WithMain(Sub(main)
+                                     Dim report As Form = ReportsR24Tests.Open("StockAgeing")
+                                     CType(report, IReportForm).SetParam(New ParamNewStockAgeingAnalysis With {.EndDate = New Date(2027, 1, 31)})
+                                     CType(report, IReportForm).UpdateReport()
+                                     Assert.Equal("Stock Ageing Analysis as on 31-Jan-2027", report.Text)
+                                     Dim cols As Integer() = Enumerable.Range(1, 7).ToArray()
+                                     Assert.Equal({"Gadget B 15.00 2.00 5.00 0.00 0.00 8.00", "Widget A 23.00 0.00 10.00 0.00 0.00 13.00", "Grand Total 38.00 2.00 15.00 0.00 0.00 21.00"}, ReportsR24Tests.Rows(Grid(report, "grd"), cols))
+                                     ReportsR24Tests.Customize(main, Sub(dlg) CType(Field(dlg, "chkShowAmount"), CheckBox).Checked = True)
+                                     Assert.Equal("Gadget B 1,420.00 200.00 500.00 0.00 0.00 720.00", ReportsR24Tests.Rows(Grid(report, "grd"), cols)(0))
+                                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub R42ExciseStockRegisterListsTheItemsReceiptsAndIssuesAndF12PicksTheItem()
+        ReportsR24Tests.WithMain(Sub(main)
+                                     Dim report As Form = ReportsR24Tests.Open("ExciseStockRegister")
+                                     Assert.Equal("Excise Stock Register: Gadget B", report.Text)
+                                     Dim cols As Integer() = Enumerable.Range(1, 15).ToArray()
+                                     Assert.Equal({"1 P-1 / 5-Dec-2026 Supplier Beta Purchase 5.00 100.00 500.00 0.00 0.00", "2 S-1 / 10-Dec-2026 Customer Alpha Sales 2.00 0.00",
+                                                   "3 RN-1 / 6-Jan-2027 Supplier Beta Receipt Note 2.00 100.00 200.00 0.00 0.00"}, ReportsR24Tests.Rows(Grid(report, "grd"), cols))
+                                     ReportsR24Tests.Customize(main, Sub(dlg)
+                                                                         ReportsR24Tests.Period(dlg, New Date(2026, 12, 1), New Date(2027, 1, 31))
+                                                                         CType(Field(dlg, "cboStockItem"), ComboBox).SelectedValue = ReportsR24Tests.Ids("Widget A")
+                                                                     End Sub)
+                                     Assert.Equal("Excise Stock Register: Widget A", report.Text)
+                                     Assert.Equal("Grand Total 10.00 500.00 0.00 7.00 0.00", String.Join(" ", cols.Select(Function(c) Grid(report, "grdGT")(0, c).Text).Where(Function(t) t <> "")))
+                                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub R46TheBillsReceivablesLedgerGetsAnOutstandingLetter()
+        Dim sale As Integer = CInt(ReportsR24Tests.db.Query("StockCo", "SELECT VouchersID FROM Vouchers WHERE VoucherNumber = 'S-1'").Rows(0)(0))
+        ReportsR24Tests.db.ExecuteWith("StockCo", "DELETE FROM BillAllocations WHERE Name = 'S-1'")
+        ReportsR24Tests.db.ExecuteWith("StockCo", "INSERT INTO BillAllocations (VouchersID, Name, BillType, Amount, BillDate, LedgerID) VALUES (@p0, 'S-1', 1, 720, '2026-12-10', @p1)", sale, ReportsR24Tests.Ids("Customer Alpha"))
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "Outstanding Letter - Customer Alpha.xml")
+        If IO.File.Exists(file) Then IO.File.Delete(file)
+        ReportsR24Tests.WithMain(Sub(main)
+                                     Dim report As BaseReports = CType(ReportsR24Tests.Open("BillsReceivables"), BaseReports)
+                                     CType(report, IReportForm).SetParam(New ParamBillsReceivables With {.LedgerID = ReportsR24Tests.Ids("Customer Alpha")})
+                                     Dim menu As ContextMenu = report.GetGrids()(0).ContextMenu
+                                     ReportsR24Tests.Answer(Of Form)(Sub() menu.MenuItems.Cast(Of MenuItem)().Single(Function(m) m.Text = "&Letter").PerformClick(), Sub(box) box.Close())
+                                 End Sub)
+        Dim letter As New Xml.XmlDocument
+        letter.Load(file)
+        Dim text As String() = letter.GetElementsByTagName("w:t").Cast(Of Xml.XmlNode)().Select(Function(n) n.InnerText).ToArray()
+        Assert.Contains("To Customer Alpha", text)
+        Assert.Contains("The bills below are still outstanding in our books, 720.00 Dr in all. Kindly arrange to settle them.", text)
+        Assert.Equal({"S-1", "10-Dec-2026", "720.00 Dr"}, text.SkipWhile(Function(t) t <> "Pending").Skip(1).Take(3))
+    End Sub
 End Class
