@@ -536,8 +536,11 @@ Friend Class frmAttendanceDateWise
 
     End Sub
 
+    ''' <summary>Saves the grid's rows as the Excel sheet the user names.</summary>
     Private Sub ExportData()
-
+        Using dlg As New SaveFileDialog With {.Filter = "Microsoft Excel Worksheets|*.xls", .FileName = "Date-wise Attendance " & dtMonthYear.Value.ToString("MMMM yyyy") & ".xls"}
+            If dlg.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then GridView1.ExportToXls(dlg.FileName)
+        End Using
     End Sub
 
     Private Sub PrintableComponentLink1_CreateReportHeaderArea(ByVal sender As Object, ByVal e As DevExpress.XtraPrinting.CreateAreaEventArgs)
