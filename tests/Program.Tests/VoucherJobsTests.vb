@@ -13,7 +13,7 @@ Public Class VoucherJobsTests
     End Sub
 
     ''' <summary>Runs test in the main window of the open company.</summary>
-    Private Shared Sub WithMain(ByVal test As Action(Of MDIMain))
+    Friend Shared Sub WithMain(ByVal test As Action(Of MDIMain))
         Dim companies As New BELMEVEL.CompanyCollection
         companies.OpenCompany("HomeCo", True)
         Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
@@ -29,7 +29,7 @@ Public Class VoucherJobsTests
     End Sub
 
     ''' <summary>Runs action while answer handles each modal window that opens; the message boxes' texts seen.</summary>
-    Private Shared Function Answering(ByVal answer As Action(Of Form), ByVal action As Action) As List(Of String)
+    Friend Shared Function Answering(ByVal answer As Action(Of Form), ByVal action As Action) As List(Of String)
         Dim seen As New List(Of String)
         Dim handled As New HashSet(Of Form)
         Dim t As New Timer With {.Interval = 200}
@@ -47,7 +47,7 @@ Public Class VoucherJobsTests
     End Function
 
     ''' <summary>Clicks the button of a window with that caption.</summary>
-    Private Shared Sub Click(ByVal f As Form, ByVal caption As String)
+    Friend Shared Sub Click(ByVal f As Form, ByVal caption As String)
         f.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = caption).PerformClick()
     End Sub
 

@@ -892,7 +892,25 @@ eh:
     Private Sub bbiClientSettings_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiClientSettings.ItemClick
     End Sub
 
+    ''' <summary>
+    ''' Tools > Repair Active Company: the entries left incomplete (item lines without allocations,
+    ''' 007 DeleteIncompleteEntries) are deleted when the user agrees, and the payments entered
+    ''' twice (007 SearchDuplicatePaymentEntries) are listed. 007 is reached by name: its TPLUSPLUS
+    ''' namespace clashes with this part's TPlusPlus alias.
+    ''' </summary>
     Private Sub bbiRepairActiveCompany_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiRepairActiveCompany.ItemClick
+        Dim entities As Reflection.Assembly = Reflection.Assembly.Load("DRADEREL")
+        Dim incomplete As DataTable = Activator.CreateInstance(entities.GetType("DRADEREL.DeleteIncompleteEntries")).FillDataTable()
+        Dim duplicates As DataTable = Activator.CreateInstance(entities.GetType("DRADEREL.SearchDuplicatePaymentEntries")).FillDataTable()
+        Dim ids As Integer() = If(incomplete Is Nothing, New Integer() {}, incomplete.Rows.Cast(Of DataRow)().Select(Function(r) CInt(r(0))).ToArray())
+        Dim caption As String = bbiRepairActiveCompany.Caption.Replace("&", "")
+        If ids.Length > 0 AndAlso MessageBox.Show(Me, "Entries left incomplete: vouchers " & String.Join(", ", ids) & ". Delete them?", caption, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+            For Each id As Integer In ids
+                Dim v As IVoucher = entities.GetType("DRADEREL.Voucher").GetMethod("GetVoucher").Invoke(Nothing, New Object() {id})
+                If v IsNot Nothing Then v.Delete()
+            Next
+        End If
+        MessageBox.Show(Me, If(duplicates.Rows.Count = 0, "No payment is entered twice.", "Payments entered twice: " & String.Join("; ", duplicates.Rows.Cast(Of DataRow)().Select(Function(r) r(0) & " and " & r(2) & " (" & Format(r(1), "0.00") & ", " & Format(r(3), "dd-MMM-yyyy") & ")"))), caption, MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
     Private Sub bsiServer_Popup(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -1066,7 +1084,7 @@ eh:
         bsiView.LinksPersistInfo.Clear()
         bsiView.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiGettingStarted, False), L(bbiTaskPane, False), L(bbiTaskPaneHelp, False), L(bbiCalculator, True), L(bbiSmartList, True), L(bbiSmartCharts, False), L(bbiContacts, False), L(bbiCustomers, False)})
         bsiTools.LinksPersistInfo.Clear()
-        bsiTools.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiFeatures, False), L(bbiConfigure, False), L(bbiSecurity, False), L(bbiPreferences, False), L(BarButtonItem1, True), L(bsiServer, True), L(bsiLicensing, False), L(bsiDataSync, True), L(bbiRestore, True), L(bbiPrintLablePrinting, False), L(bbiPayroll, True), L(bbiYearEnd, True)})
+        bsiTools.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bbiFeatures, False), L(bbiConfigure, False), L(bbiSecurity, False), L(bbiPreferences, False), L(BarButtonItem1, True), L(bsiServer, True), L(bsiLicensing, False), L(bsiDataSync, True), L(bbiRestore, True), L(bbiRepairActiveCompany, False), L(bbiPrintLablePrinting, False), L(bbiPayroll, True), L(bbiYearEnd, True)})
         BarSubItem6.LinksPersistInfo.Clear()
         BarSubItem6.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {L(bsiOpenInMultipleWindows, False), L(BarMdiChildrenListItem1, True)})
         bsiHelp.LinksPersistInfo.Clear()
