@@ -161,13 +161,14 @@ Public Class AccountsPrinting
         DetailsGrid(1, 3).HorizontalAlignment = GridHorizontalAlignment.Right
     End Sub
 
-    ''' <summary>The totals row, the amount in words and the narration, in the details' columns.</summary>
+    ''' <summary>The totals row, the amount in words (two lines high) and the narration, in the details' columns.</summary>
     Public Sub SetupGridFooter() Implements IVoucherPrint.SetupGridFooter
         FooterGrid.ColCount = 3
         FooterGrid.RowCount = 3
         FooterGrid.ColWidths(1) = 400
         FooterGrid.ColWidths(2) = 100
         FooterGrid.ColWidths(3) = 100
+        FooterGrid.RowHeights(2) = FooterGrid.RowHeights(1) * 2
         FooterGrid(1, 2).HorizontalAlignment = GridHorizontalAlignment.Right
         FooterGrid(1, 3).HorizontalAlignment = GridHorizontalAlignment.Right
     End Sub
