@@ -194,6 +194,21 @@ Partial Public Class ReportsR1Tests
                      Assert.Empty(Lines(report, 1))
                  End Sub)
     End Sub
+    <Fact>
+    Public Sub R6LedgerMonthlySummaryChartHasABarAMonthForDebitsAndCredits()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("LedgerMonthlySummaryChart")
+                     Dim chart As DevExpress.XtraCharts.ChartControl = CType(Field(report, "ChartControl1"), DevExpress.XtraCharts.ChartControl)
+                     Dim points As Func(Of Integer, String) = Function(s) String.Join(" ", chart.Series(s).Points.Where(Function(p) p.Values(0) <> 0).Select(Function(p) p.Argument.ToString() & " " & p.Values(0)))
+                     Assert.Equal("November 2026 4000 December 2026 25000", points(1))
+                     Customize(main, Sub(dlg)
+                                         Period(dlg, New Date(2026, 12, 1), New Date(2026, 12, 31))
+                                         CType(Field(dlg, "CboLedgerName"), BELMEVEL.UI.Controls.AutoCompleteCombo).ComboValue = "Main Cash"
+                                     End Sub)
+                     Assert.Equal("", points(0))
+                     Assert.Equal("December 2026 25000", points(1))
+                 End Sub)
+    End Sub
 End Class
 
 ''' <summary>
