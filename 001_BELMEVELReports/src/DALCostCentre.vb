@@ -19,6 +19,18 @@ Public Class DALCostCentre
         Return Query("SELECT CostCentreID AS Cost_ID, Name AS Cost_centre FROM CostCentre")
     End Function
 
+    ''' <summary>
+    ''' The cost centre allocations of the lines of live vouchers dated from fromDate to toDate:
+    ''' their cost category and cost centre, the line's ledger, the voucher's date and the amount as
+    ''' a debit or a credit.
+    ''' </summary>
+    Public Function GetAllocations(ByVal fromDate As Date, ByVal toDate As Date) As DataTable
+        Return New DBMisc().GetDataTableSQL("SELECT ISNULL(k.Name, '') AS Category, c.Name AS CostCentre, ISNULL(l.Name, '') AS Ledger, v.VoucherDate, " &
+            "CASE WHEN c.DeemedPositive = 1 THEN c.Amount ELSE 0 END AS Debit, CASE WHEN c.DeemedPositive = 1 THEN 0 ELSE c.Amount END AS Credit " &
+            "FROM CostCentreAllocation c INNER JOIN Vouchers v ON v.VouchersID = c.VouchersID LEFT JOIN LEDGER l ON l.ID = c.LedgerID LEFT JOIN CostCategory k ON k.CostCategoryID = c.CategoryID " &
+            "WHERE v.IsCancelled = 0 AND v.IsOptional = 0 AND v.VoucherDate >= @p0 AND v.VoucherDate <= @p1 ORDER BY k.Name, c.Name, l.Name, v.VoucherDate", fromDate, toDate)
+    End Function
+
     Private Function Query(ByVal sql As String) As DataTable
         Dim table As New DataTable
         Using da As New SqlDataAdapter(sql, SqlClientConnectionString(If(String.IsNullOrEmpty(strDB), GetDatabase(), strDB)))

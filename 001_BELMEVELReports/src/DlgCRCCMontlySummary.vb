@@ -72,6 +72,7 @@ Public Class DlgCRCCMontlySummary
     Public Sub UpdateControls(ByVal prop As Object) Implements IReportCustomizeDialog.UpdateControls
         ' The cost centre is matched by the combo's value, but periodicity is stored and restored
         ' as its displayed text.
+        FillCostCenter()
         Me.CboCostCentre.SelectedValue = DisplayOptions.CostCentre
         Me.cboPeriodicity.Text = DisplayOptions.Periodicity
         Me.chkAverage.Checked = DisplayOptions.ShowAverage
@@ -96,8 +97,12 @@ Public Class DlgCRCCMontlySummary
     End Sub
 
 
+    ''' <summary>
+    ''' Lists the cost centres (by name, the value the options keep).
+    ''' </summary>
     Private Sub FillCostCenter()
-
+        Dim dt As DataTable = New DALCostCentre().GetBELMEVELCostCenterMaster()
+        CboCostCentre.BindDataWithSelect(dt.DefaultView, "Cost_centre", "Cost_centre", True)
     End Sub
 
     Private Sub chkNettTrans_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)

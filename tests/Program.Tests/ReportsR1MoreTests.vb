@@ -209,6 +209,34 @@ Partial Public Class ReportsR1Tests
                      Assert.Equal("December 2026 25000", points(1))
                  End Sub)
     End Sub
+    ''' <summary>Cost centres Office and Shop (category Primary Cost Category): of P-1's rent 2000 to Office and 1000 to Shop; J-2's sales of 20000 to Shop.</summary>
+    Private Shared Sub AddCostCentres()
+        If db.Query("ReportCo", "SELECT CostCentreID FROM CostCentre WHERE Name = 'Office'").Rows.Count > 0 Then Return
+        db.Execute("ReportCo", "INSERT INTO CostCategory (Name) VALUES ('Primary Cost Category')", "INSERT INTO CostCentre (Name) VALUES ('Office')", "INSERT INTO CostCentre (Name) VALUES ('Shop')")
+        For Each a As Object() In {New Object() {"P-1", "Rent", "Office", 2000, True}, New Object() {"P-1", "Rent", "Shop", 1000, True}, New Object() {"J-2", "Sales", "Shop", 20000, False}}
+            db.ExecuteWith("ReportCo", "INSERT INTO CostCentreAllocation (VouchersID, LedgerID, CategoryID, Name, Amount, DeemedPositive) SELECT (SELECT VouchersID FROM Vouchers WHERE VoucherNumber = @p0), " &
+                           "(SELECT ID FROM LEDGER WHERE Name = @p1), (SELECT CostCategoryID FROM CostCategory), @p2, @p3, @p4", a)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub R7CostCentreReportsSumWhatTheLinesAllocatedToEachCentre()
+        AddCostCentres()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("CostCentreBreakup")
+                     Assert.Equal({"Office 2000 0", "Rent 2000 0", "Shop 1000 20000", "Rent 1000 0", "Sales 0 20000"}, Lines(report, 1, 2, 3))
+                     report = Open("CostCategory")
+                     Assert.Equal({"Primary Cost Category 3000 20000", "Office 2000 0", "Shop 1000 20000"}, Lines(report, 1, 2, 3))
+                     report = Open("CCMontlySummary")
+                     Customize(main, Sub(dlg)
+                                         Period(dlg, New Date(2026, 11, 1), New Date(2026, 12, 31))
+                                         Dim centres As BELMEVEL.UI.Controls.AutoCompleteCombo = CType(Field(dlg, "CboCostCentre"), BELMEVEL.UI.Controls.AutoCompleteCombo)
+                                         centres.SelectedIndex = centres.FindStringExact("Shop")
+                                     End Sub)
+                     Assert.Equal({"November 2026 0 0 0", "December 2026 1000 20000 -19000"}, Lines(report, 1, 2, 3, 4))
+                     Assert.Equal("Cost Centre Monthly Summary: Shop", report.Text)
+                 End Sub)
+    End Sub
 End Class
 
 ''' <summary>
