@@ -104,6 +104,7 @@ Public Class BaseDlgReportCustomize
         ' Some dialogs' designers move the button strip out of sight (no dock, no size): it stays at the bottom.
         PnlButtons.Dock = DockStyle.Bottom
         PnlButtons.Height = Math.Max(PnlButtons.Height, 36)
+        If pbxMiddle.Controls.Count = 0 Then Controls.Remove(pbxMiddle)
         For Each c As Control In Controls.Cast(Of Control)().Where(Function(x) x IsNot BaseTabControl AndAlso x IsNot lblHeader AndAlso x IsNot PnlButtons).ToArray()
             c.Location = New Point(Math.Max(0, c.Left), Math.Max(0, c.Top))
             GridTab.Controls.Add(c)
@@ -177,6 +178,7 @@ Public Class BaseDlgReportCustomize
     ''' <summary>The dialog offers no period (date) options.</summary>
     Protected Sub DisablePeriodOptions()
         bDateTab = False
+        BaseTabControl.TabPages.Remove(TabPageDate)
     End Sub
 
     Public Sub New(ByVal bFontTab As Boolean, ByVal bChartTab As Boolean, ByVal bDateTab As Boolean, Optional ByVal eTab As eTabIndex = eTabIndex.DateTab, Optional ByVal iUserTabIndex As Integer = 0, Optional ByVal selectControl As Object = Nothing, Optional ByVal bShowAppearanceOfName As Boolean = False)

@@ -72,8 +72,8 @@ Public Class StockSummaryData
 			Dim op As Collection.StockDetails = If(opening.ContainsKey(id), opening(id), New Collection.StockDetails)
 			Dim cl As Collection.StockDetails = If(closing.ContainsKey(id), closing(id), New Collection.StockDetails)
 			Dim moves As Collection.StockVoucher() = period.stockVouchers.Where(Function(sv) sv.StockItemID = id AndAlso sv.VoucherDate >= DisplayOptions.StartDate).ToArray()
-			valuationDT.Rows.Add(op.ClosingQuantity, op.ClosingValue, moves.Where(Function(sv) sv.ActualQty > 0).Sum(Function(sv) sv.ActualQty), moves.Where(Function(sv) sv.ActualQty > 0).Sum(Function(sv) sv.Amount),
-				-moves.Where(Function(sv) sv.ActualQty < 0).Sum(Function(sv) sv.ActualQty), cl.ClosingQuantity, cl.ClosingValue, id)
+			valuationDT.Rows.Add(op.ClosingQuantity, Math.Round(op.ClosingValue, 2), moves.Where(Function(sv) sv.ActualQty > 0).Sum(Function(sv) sv.ActualQty), moves.Where(Function(sv) sv.ActualQty > 0).Sum(Function(sv) sv.Amount),
+				-moves.Where(Function(sv) sv.ActualQty < 0).Sum(Function(sv) sv.ActualQty), cl.ClosingQuantity, Math.Round(cl.ClosingValue, 2), id)
 		Next
 		Return New Collection.StockSummary.Data With {.Rows = GetStockItemRows(0, True)}
 	End Function
