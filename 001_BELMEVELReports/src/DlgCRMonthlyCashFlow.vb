@@ -18,6 +18,7 @@ Public Class DlgCRMonthlyCashFlow
       Optional ByVal iUserTabIndex As Integer = 0, _
       Optional ByVal selectControl As Object = Nothing)
 
+    MyBase.New(prop, strWindowID, bFontTab, bChartTab, bDateTab, eTab, iUserTabIndex, selectControl)
     ' This call is required by the Windows Form Designer.
     InitializeComponent()
     DisplayOptions = prop
@@ -30,7 +31,7 @@ Public Class DlgCRMonthlyCashFlow
 
   Private Sub frmCustomize_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     ' Controls are filled from DisplayOptions only on Load.
-    Me.cboPeriodicity.ComboValue = Me.DisplayOptions.Periodicity
+    Me.cboPeriodicity.ComboValue = If(Me.DisplayOptions.Periodicity = Periodicity.Yearly, "None", Me.DisplayOptions.Periodicity.ToString())
     Me.chkAverage.Checked = Me.DisplayOptions.chkAverage
   End Sub
   Public Function GetObjectToSerialize() As Object Implements IReportCustomizeDialog.GetObjectToSerialize
@@ -45,9 +46,8 @@ Public Class DlgCRMonthlyCashFlow
   End Sub
   Public Sub UpdateReportParameters() Implements BELMEVEL.IReportCustomizeDialog.UpdateReportParameters
 
-    ' Holds the combo text, one of "None", "Monthly" or "Quarterly" from the designer list.
-    ' Nothing here rejects a blank value.
-    Me.DisplayOptions.Periodicity = Me.cboPeriodicity.ComboValue
+    ' The combo text, one of "None" (the whole period), "Monthly" or "Quarterly" from the designer list.
+    Me.DisplayOptions.Periodicity = If(Me.cboPeriodicity.ComboValue = "Quarterly", Periodicity.Quarterly, If(Me.cboPeriodicity.ComboValue = "Monthly", Periodicity.Monthly, Periodicity.Yearly))
     ' Unlike the monthly ledger summary, this average does not depend on any other checkbox.
     Me.DisplayOptions.chkAverage = Me.chkAverage.Checked
 

@@ -156,43 +156,19 @@ Imports bp = BELMEVEL.BusinessParty
 
         ParentRow.MonthDetails.Merge(monthRow)
 
-        '##########      Opening Balance  ##############
-        Dim rsOpBalBank As Recordset = Options.FinancialYearDetail.GetOpeningBalance(ClosingBalanceType.BankBalance)
-        Dim rsOpBalCash As Recordset = Options.FinancialYearDetail.GetOpeningBalance(ClosingBalanceType.CashBalance)
-#Region "Stored Procedure Call"
-
-        Dim Param As Parameter = Options.GetSPParameterNew
-        Dim ds As DataSet = DBSql.ExecuteSP("spGetOpeningBalance", Param)
-#End Region
-        ' Any periodicity not listed keeps the default -1, the same value as Yearly.
-        Dim PeriodicityCriteria As String = "-1"
-        If Options.Periodicity = Periodicity.Monthly Then
-            PeriodicityCriteria = "-3"
-        ElseIf Options.Periodicity = Periodicity.Quarterly Then
-            PeriodicityCriteria = "-2"
-        ElseIf Options.Periodicity = Periodicity.Yearly Then
-            PeriodicityCriteria = "-1"
-        ElseIf Options.Periodicity = Periodicity.Weekly Then
-            PeriodicityCriteria = "-4"
+        ' The whole period's flows are the sum of its period rows; the averages spread them over the rows.
+        For Each r As MonthlyCashFlowRow In ParentRow.MonthDetails
+            ParentRow.InFlowTotal += r.Inflow
+            ParentRow.OutFlowTotal += r.OutFlow
+        Next
+        ParentRow.NettFlowTotal = ParentRow.InFlowTotal - ParentRow.OutFlowTotal
+        If ParentRow.MonthDetails.Count > 0 Then
+            ParentRow.AverageInflow = ParentRow.InFlowTotal / ParentRow.MonthDetails.Count
+            ParentRow.AverageOutFlow = ParentRow.OutFlowTotal / ParentRow.MonthDetails.Count
         End If
-        Dim ProfitLoss As Decimal = CalculateProfitLoss()
-        ' The opening cash figure comes from CalculateProfitLoss, not from rsOpBalCash.
-        ParentRow.OpCash = CDec(ProfitLoss)
-        ' Reads the first field of the current record, so rsOpBalBank must be positioned on a
-        ' record.
-        ParentRow.OpBank = (rsOpBalBank.Fields(0).Value)
-
-        ' Closing figures come from the first period row only, so MonthDetails must hold at least
-        ' one row.
-        ParentRow.CLCash = ParentRow.MonthDetails(0).CLCash
-        ParentRow.CLBank = ParentRow.MonthDetails(0).CLBank
-
-        ' Net and Inflow both add all four opening and closing balances onto the first period's
-        ' totals, while Outflow takes none. For example, inflow 1000 with OpCash 100, OpBank 200,
-        ' CLCash 50 and CLBank 50 gives 1400.
-        ParentRow.GrandTotal._Net = (ParentRow.MonthDetails(0).GrandTotal._Net + ParentRow.OpCash + ParentRow.OpBank + ParentRow.CLCash + ParentRow.CLBank)
-        ParentRow.GrandTotal._Inflow = ParentRow.MonthDetails(0).GrandTotal._Inflow + ParentRow.OpCash + ParentRow.CLCash + ParentRow.OpBank + ParentRow.CLBank
-        ParentRow.GrandTotal._Outflow = ParentRow.MonthDetails(0).GrandTotal._Outflow
+        ParentRow.GrandTotal._Inflow = ParentRow.InFlowTotal
+        ParentRow.GrandTotal._Outflow = ParentRow.OutFlowTotal
+        ParentRow.GrandTotal._Net = ParentRow.NettFlowTotal
         Return ParentRow
     End Function
 #End Region
@@ -207,7 +183,7 @@ Imports bp = BELMEVEL.BusinessParty
         Return Nothing
     End Function
     ''' <summary>
-    ''' Only Daily and Weekly produce rows. Any other periodicity returns Nothing.
+    ''' Daily and Weekly rows, months or quarters; any other periodicity gives the whole period as one row.
     ''' </summary>
     Private Function GetMonthDataNew() As MonthlyCashFlowRowCollection
         Select Case Options.Periodicity
@@ -215,9 +191,29 @@ Imports bp = BELMEVEL.BusinessParty
                 Return GetDailyData()
             Case Periodicity.Weekly
                 Return GetWeekDataNew()
-
+            Case Periodicity.Monthly
+                Return GetMonthsData(1)
+            Case Periodicity.Quarterly
+                Return GetMonthsData(3)
         End Select
-        Return Nothing
+        Return GetMonthsData(0)
+    End Function
+
+    ''' <summary>The period in rows of months months each (0: one row), each named by its first month, or its dates when it is the whole period.</summary>
+    Private Function GetMonthsData(ByVal months As Integer) As MonthlyCashFlowRowCollection
+        Dim coll As New MonthlyCashFlowRowCollection
+        Dim dtTemp As Date = Options.PeriodStartDate
+        While dtTemp <= Options.PeriodEndDate
+            Dim Row As New MonthlyCashFlowRow With {.StartDate = dtTemp, .RangeMin = dtTemp}
+            Row.RangeMax = If(months = 0, Options.PeriodEndDate, New Date(dtTemp.Year, dtTemp.Month, 1).AddMonths(months).AddDays(-1))
+            If Row.RangeMax > Options.PeriodEndDate Then Row.RangeMax = Options.PeriodEndDate
+            Row.Particulars = If(months = 0, Format(Row.RangeMin, "d-MMM-yyyy") & " to " & Format(Row.RangeMax, "d-MMM-yyyy"), Format(dtTemp, "MMMM yyyy"))
+            Row.ColumnID = "M_" & Format(Row.RangeMin, "ddMMMyy") & "_" & Format(Row.RangeMax, "ddMMMyy")
+            FillAmount(0, 0, Row)
+            coll.Add(Row)
+            dtTemp = Row.RangeMax.AddDays(1)
+        End While
+        Return coll
     End Function
     Private Function GetDailyData() As MonthlyCashFlowRowCollection
 
@@ -260,23 +256,19 @@ Imports bp = BELMEVEL.BusinessParty
         End If
         Row.ColumnID = "W_" & Format(dtTemp, "ddMMMyy") & "_" & Format(dtTempEndDt, "ddMMMyy")
         Row.StartDate = dtTemp
+        Row.RangeMin = dtTemp
+        Row.RangeMax = dtTempEndDt
+        Row.Particulars = Format(dtTemp, "d-MMM-yyyy") & " to " & Format(dtTempEndDt, "d-MMM-yyyy")
         ' Moving dtTemp to the day after the week end is what advances the caller's loop.
         dtTemp = dtTempEndDt.AddDays(1)
         Return Row
     End Function
+    ''' <summary>The row's inflow, outflow and nett flow of cash and bank over its dates (the cash flow's, CashFlowMergeData).</summary>
     Private Sub FillAmount(ByVal iAmountCol As Integer, ByRef iStep As Integer, ByRef Row As MonthlyCashFlowRow)
-
-        ' Rewinds so that every week scans all of ReportData, whatever position the previous pass
-        ' left.
-        Options.ReportData.MoveFirst()
-
-        Do While Not Options.ReportData.EOF
-            If Not Options.ReportData.Fields("VoucherDate").Value Is DBNull.Value Then
-            End If
-
-            Options.ReportData.MoveNext()
-        Loop
-
+        Dim flow As BELMEVEL.Reports.Collection.BalanceSheet.Data = New CashFlowMergeData With {.DisplayOptions = New ParamCashFlow With {.StartDate = Row.RangeMin, .EndDate = Row.RangeMax}}.DoWork()
+        Row.Inflow = flow.Left.Total
+        Row.OutFlow = flow.Right.Total
+        Row.NettFlow = flow.Nett
     End Sub
 
 

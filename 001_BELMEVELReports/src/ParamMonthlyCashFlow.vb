@@ -14,4 +14,15 @@ Public Class ParamMonthlyCashFlow
     Public Property GroupID As Integer Implements IParamMonthlyCashFlow.GroupID
     Public Property Periodicity As Periodicity
     Public Property chkAverage As Boolean
+    ''' <summary>The period the data builder (MonthlyCashFlowData) splits: the options' dates.</summary>
+    Public ReadOnly Property PeriodStartDate As Date
+        Get
+            Return StartDate
+        End Get
+    End Property
+    Public ReadOnly Property PeriodEndDate As Date
+        Get
+            Return EndDate
+        End Get
+    End Property
 End Class
