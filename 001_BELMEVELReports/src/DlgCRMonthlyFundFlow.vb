@@ -55,6 +55,8 @@ Imports Syncfusion.Windows.Forms.Grid.Grouping
         ' index straight into BucketType.
         cboPeriodicity.AddItem("Monthly")
         cboPeriodicity.AddItem("Quarterly")
+        ' The options' periodicity is the one shown (BucketType 0: Monthly).
+        cboPeriodicity.SelectedIndex = If(Me.DisplayOptions.BucketType = 0, 0, 1)
 
         'After "Ledger names" have been filled in cboLedGroup.....'
         'set the control values 

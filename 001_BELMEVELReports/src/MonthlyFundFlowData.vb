@@ -161,7 +161,7 @@ Imports dic = System.Data
         Return Nothing
     End Function
     ''' <summary>
-    ''' Only Daily and Weekly produce rows. Any other periodicity returns Nothing.
+    ''' Daily and Weekly rows, months or quarters; any other periodicity gives the whole period as one row.
     ''' </summary>
     Private Function GetMonthDataNew() As MonthlyFundFlowRowCollection
         Select Case Options.Periodicity
@@ -169,8 +169,38 @@ Imports dic = System.Data
                 Return GetDailyData()
             Case Periodicity.Weekly
                 Return GetWeekDataNew()
+            Case Periodicity.Monthly
+                Return GetMonthsData(1)
+            Case Periodicity.Quarterly
+                Return GetMonthsData(3)
         End Select
-        Return Nothing
+        Return GetMonthsData(0)
+    End Function
+
+    ''' <summary>
+    ''' The period in rows of months months each (0: one row), each named by its first month: the
+    ''' working capital at its start and end and the funds it gained (FillAmount); the totals take the
+    ''' first opening, the last closing and the sum of the flows.
+    ''' </summary>
+    Private Function GetMonthsData(ByVal months As Integer) As MonthlyFundFlowRowCollection
+        Dim coll As New MonthlyFundFlowRowCollection
+        Dim dtTemp As Date = Options.PeriodStartDate
+        While dtTemp <= Options.PeriodEndDate
+            Dim Row As New MonthlyFundFlowRow With {.StartDate = dtTemp, .RangeMin = dtTemp}
+            Row.RangeMax = If(months = 0, Options.PeriodEndDate, New Date(dtTemp.Year, dtTemp.Month, 1).AddMonths(months).AddDays(-1))
+            If Row.RangeMax > Options.PeriodEndDate Then Row.RangeMax = Options.PeriodEndDate
+            Row.EndDate = Row.RangeMax
+            Row.Particulars = If(months = 0, Format(Row.RangeMin, "d-MMM-yyyy") & " to " & Format(Row.RangeMax, "d-MMM-yyyy"), Format(dtTemp, "MMMM yyyy"))
+            Row.ColumnID = Format(Row.RangeMin, "ddMMMyy") & "_" & Format(Row.RangeMax, "ddMMMyy")
+            FillAmount(0, 0, cOpenBal, 0, Row.RangeMin, Row.RangeMax, Row)
+            Row.CalculateNewNetNew()
+            If coll.Count = 0 Then cTotalOpBal = Row.Opening
+            cTotalCLBal = Row.Closing
+            cTotalFlow += Row.Net
+            coll.Add(Row)
+            dtTemp = Row.RangeMax.AddDays(1)
+        End While
+        Return coll
     End Function
     Private Function CalOpeningBalance() As Decimal
 
@@ -272,7 +302,15 @@ Imports dic = System.Data
     ByRef cOpBal As Decimal, ByVal cOpStock As Decimal, _
     ByVal dtTempStartDate As Date, ByVal dtTempEndDate As Date, _
     ByRef Row As MonthlyFundFlowRow) As Decimal
-
+        ' The working capital (current assets less current liabilities) at the start and at the end, as the fund flow works it out.
+        Dim wc As Collection.BalanceSheet.WorkingCapitalRow() = CType(New FundFlowData With {.DisplayOptions = New ParamFundFlow With {.StartDate = dtTempStartDate, .EndDate = dtTempEndDate}}.GetData(), Collection.BalanceSheet.Data).WorkingCapitalRows.Cast(Of Collection.BalanceSheet.WorkingCapitalRow)().ToArray()
+        Row.Opening = wc(0).Amount
+        Row.Closing = wc(1).Amount
+        Row.OpeningBalance = Row.Opening
+        Row.ClosingBalance = Row.Closing
+        Row.FundsFlow = Row.Closing - Row.Opening
+        cOpBal = Row.Closing
+        Return Row.Closing
     End Function
 
     Private Function GetForexGainLoss(ByVal StartDate As Date, ByVal EndDate As Date) As Decimal

@@ -12,7 +12,22 @@ Public Class ParamMonthlyFundFlow
     Public Property MonthlyGroupFundFlow As Boolean Implements IParamMonthlyFundFlow.MonthlyGroupFundFlow
     Public Property ShowAverage As Boolean Implements IParamMonthlyFundFlow.ShowAverage
     Public Property BucketType As Integer
-    Public Property PeriodEndDate As Object
-    Public Property PeriodStartDate As Object
+    ''' <summary>The period the data builder (MonthlyFundFlowData) splits: the options' dates.</summary>
+    Public ReadOnly Property PeriodEndDate As Date
+        Get
+            Return EndDate
+        End Get
+    End Property
+    Public ReadOnly Property PeriodStartDate As Date
+        Get
+            Return StartDate
+        End Get
+    End Property
+    ''' <summary>The rows the dialog's periodicity asks for: months (BucketType 0) or quarters.</summary>
+    Public ReadOnly Property Periodicity As Periodicity
+        Get
+            Return If(BucketType = 0, Periodicity.Monthly, Periodicity.Quarterly)
+        End Get
+    End Property
     Public Property bAverage As Boolean
 End Class

@@ -21,4 +21,19 @@ Partial Public Class ReportsR1Tests
                      Assert.Equal({"October 2026 12000 14000 -2000"}, Lines(report, 1, 2, 3, 4))
                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub R11MonthlyFundFlowShowsTheWorkingCapitalMonthByMonth()
+        WithMain(Sub(main)
+                     Open("MonthlyFundFlow")
+                     ' Working capital: 50000 cash from Dec 2025; Nov 2026 4000 cash paid ahead to Mehta (no change);
+                     ' Dec: 7000 from the bank for furniture, profit 17000 (sales 20000, rent 3000).
+                     Customize(main, Sub(dlg) Period(dlg, New Date(2026, 11, 1), New Date(2026, 12, 31)))
+                     Dim report As Form = Application.OpenForms.OfType(Of frmMonthlyFundFlow)().Single()
+                     Assert.Equal({"November 2026 50000 50000 0", "December 2026 50000 60000 10000"}, Lines(report, 1, 2, 3, 4))
+                     Assert.Equal(10000D, Grid(report, "grdGT").Float(0, 4))
+                     Customize(main, Sub(dlg) CType(Field(dlg, "cboPeriodicity"), ComboBox).SelectedIndex = 1)
+                     Assert.Equal({"November 2026 50000 60000 10000"}, Lines(report, 1, 2, 3, 4))
+                 End Sub)
+    End Sub
 End Class
