@@ -38,7 +38,7 @@ Imports Syncfusion.Windows.Forms.Grid
         Return DisplayOptions.OptionID
     End Function
     Public Sub ShowCustomize(ByVal eTab As BELMEVEL.eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements BELMEVEL.IReportForm.ShowCustomize
-
+        ShowCustomize_Base(eTab, iUserTabIndex, DisplayOptions, selectControl)
     End Sub
 
 #End Region
@@ -92,7 +92,13 @@ Imports Syncfusion.Windows.Forms.Grid
         grd.RowCount = 1
         grd.Alpha(0, 1) = "Particulars"
         grd.ColWidth(1) = 300
-        dispLOA(GroupsLedgerXML().Tables(0).Select(), 1, True)
+        Dim ds As DataSet = GroupsLedgerXML()
+        Dim groups As DataTable = ds.Tables(0)
+        level = 0
+        Dim row As Integer = 1
+        dispLOA(groups.Select("ParentID = 0 OR ParentID IS NULL", "GroupID"), row)
+        ' Ledgers under no group of the company's close the list.
+        dispLOA(ds.Tables(1).Select().Where(Function(l) IsDBNull(l("ParentID")) OrElse groups.Select("GroupID = " & CInt(l("ParentID"))).Length = 0).ToArray(), row, True)
     End Sub
 
 #End Region
@@ -115,8 +121,11 @@ Imports Syncfusion.Windows.Forms.Grid
 
 #Region " Group-Ledger Levels "
 
+    ''' <summary>The company's groups (table 0) and ledgers (table 1, with the group each is under).</summary>
     Private Function GroupsLedgerXML() As DataSet
-        Return GetDataSet("SELECT Name FROM LEDGER ORDER BY Name")
+        GroupsLedgerXML = GetDataSet("SELECT GroupID, ParentID, Name FROM [Group] ORDER BY Name")
+        GroupsLedgerXML.Tables.Add(New DBMisc().GetDataTableSQL("SELECT Name, ParentID FROM LEDGER ORDER BY Name"))
+        GroupsLedgerXML.Tables(1).TableName = "Ledgers"
     End Function
 
     Private iFirstCol As Integer
@@ -128,11 +137,18 @@ Imports Syncfusion.Windows.Forms.Grid
     ''' rowindex is ByRef, so any change made here carries back to the caller's row counter. The
     ''' same holds for the other disp routines.
     ''' </summary>
+    ''' Each group is followed, one level in, by its ledgers and then its sub-groups.
     Private Sub dispLOA(ByVal drs() As DataRow, ByRef rowindex As Integer, Optional ByVal bIsLedger As Boolean = False)
         For Each dr As DataRow In drs
             grd.RowCount = rowindex + 1
-            grd.Alpha(rowindex, 1) = dr("Name").ToString()
+            grd.Alpha(rowindex, 1) = Space(level * 4) & dr("Name").ToString()
             rowindex += 1
+            If bIsLedger Then Continue For
+            Dim ds As DataSet = dr.Table.DataSet
+            level += 1
+            dispLOA(ds.Tables("Ledgers").Select("ParentID = " & CInt(dr("GroupID"))), rowindex, True)
+            dispLOA(dr.Table.Select("ParentID = " & CInt(dr("GroupID")) & " AND GroupID <> " & CInt(dr("GroupID")), "Name"), rowindex)
+            level -= 1
         Next
     End Sub
 

@@ -36,4 +36,18 @@ Partial Public Class ReportsR1Tests
                      Assert.Equal({"November 2026 50000 60000 10000"}, Lines(report, 1, 2, 3, 4))
                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub R17ListOfAccountsListsEachGroupWithItsLedgersAndSubGroups()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("LOA")
+                     Customize(main, Sub(dlg) Return)
+                     Dim grd As GridExtensions.MyGridControl = Grid(report, "grd")
+                     Dim names As String() = Enumerable.Range(1, grd.RowCount - 1).Select(Function(r) grd.Alpha(r, 1)).ToArray()
+                     Dim at As Integer = Array.IndexOf(names, "    Cash-in-hand")
+                     Assert.Equal({"Current Assets", "    Bank Accounts", "        State Bank"}, names.Skip(Array.IndexOf(names, "Current Assets")).Take(3))
+                     Assert.Equal({"    Cash-in-hand", "        Main Cash", "            Cash"}, names.Skip(at).Take(3))
+                     Assert.Equal({"Capital Account", "    Capital", "    Reserves & Surplus"}, names.Take(3))
+                 End Sub)
+    End Sub
 End Class
