@@ -163,8 +163,8 @@ Imports bp = BELMEVEL.BusinessParty
         Next
         ParentRow.NettFlowTotal = ParentRow.InFlowTotal - ParentRow.OutFlowTotal
         If ParentRow.MonthDetails.Count > 0 Then
-            ParentRow.AverageInflow = ParentRow.InFlowTotal / ParentRow.MonthDetails.Count
-            ParentRow.AverageOutFlow = ParentRow.OutFlowTotal / ParentRow.MonthDetails.Count
+            ParentRow.AverageInflow = Math.Round(ParentRow.InFlowTotal / ParentRow.MonthDetails.Count, 2)
+            ParentRow.AverageOutFlow = Math.Round(ParentRow.OutFlowTotal / ParentRow.MonthDetails.Count, 2)
         End If
         ParentRow.GrandTotal._Inflow = ParentRow.InFlowTotal
         ParentRow.GrandTotal._Outflow = ParentRow.OutFlowTotal

@@ -12,7 +12,7 @@ Public Class frmMonthlyCashFlow
 
     Public DisplayOptions As ParamMonthlyCashFlow
     Public WithEvents grd As New GridExtensions.MyGridControl With {.Dock = DockStyle.Fill}
-    Friend WithEvents grdGT As New GridExtensions.MyGridControl With {.Dock = DockStyle.Bottom, .Height = 48}
+    Friend WithEvents grdGT As New GridExtensions.MyGridControl With {.Dock = DockStyle.Bottom, .Height = 66}
 
     Public Sub New()
         Controls.Add(grd)

@@ -12,7 +12,7 @@ Public Class frmMonthlyFundFlow
 
     Public DisplayOptions As ParamMonthlyFundFlow
     Public WithEvents grd As New GridExtensions.MyGridControl With {.Dock = DockStyle.Fill}
-    Friend WithEvents grdGT As New GridExtensions.MyGridControl With {.Dock = DockStyle.Bottom, .Height = 48}
+    Friend WithEvents grdGT As New GridExtensions.MyGridControl With {.Dock = DockStyle.Bottom, .Height = 66}
 
     Public Sub New()
         Controls.Add(grd)
@@ -57,9 +57,9 @@ Public Class frmMonthlyFundFlow
         grdGT.Float(0, 4) = data.GrandTotal.Net
         If grdGT.RowCount = 2 Then
             grdGT.Alpha(1, 1) = "Average"
-            grdGT.Float(1, 2) = rows.Average(Function(r) r.Opening)
-            grdGT.Float(1, 3) = rows.Average(Function(r) r.Closing)
-            grdGT.Float(1, 4) = rows.Average(Function(r) r.Net)
+            grdGT.Float(1, 2) = Math.Round(rows.Average(Function(r) r.Opening), 2)
+            grdGT.Float(1, 3) = Math.Round(rows.Average(Function(r) r.Closing), 2)
+            grdGT.Float(1, 4) = Math.Round(rows.Average(Function(r) r.Net), 2)
         End If
         Text = GetReportTitle()
     End Sub
