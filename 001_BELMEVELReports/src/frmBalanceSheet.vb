@@ -13,7 +13,7 @@ Public Class frmBalanceSheet
 
     Public DisplayOptions As ParamBalanceSheet
     Public WithEvents grd As New GridExtensions.MyGridControl With {.Dock = DockStyle.Fill}
-    Friend WithEvents grdGT As New GridExtensions.MyGridControl With {.Dock = DockStyle.Bottom, .Height = 24}
+    Friend WithEvents grdGT As New GridExtensions.MyGridControl With {.Dock = DockStyle.Bottom, .Height = 40}
 
     Public Sub New()
         Controls.Add(grd)

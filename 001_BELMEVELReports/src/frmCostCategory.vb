@@ -9,7 +9,7 @@ Public Class frmCostCategory
 
     Public DisplayOptions As ParamCostCategory
     Public WithEvents grd As New GridExtensions.MyGridControl With {.Dock = DockStyle.Fill}
-    Friend WithEvents grdGT As New GridExtensions.MyGridControl With {.Dock = DockStyle.Bottom, .Height = 24}
+    Friend WithEvents grdGT As New GridExtensions.MyGridControl With {.Dock = DockStyle.Bottom, .Height = 40}
 
     Public Sub New()
         Controls.Add(grd)

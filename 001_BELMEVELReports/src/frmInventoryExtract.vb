@@ -12,7 +12,7 @@ Public Class frmInventoryExtract
 
     Public DisplayOptions As ParamInventoryExtract
     Public WithEvents grd As New GridExtensions.MyGridControl With {.Dock = DockStyle.Fill}
-    Friend WithEvents grdGT As New GridExtensions.MyGridControl With {.Dock = DockStyle.Bottom, .Height = 24}
+    Friend WithEvents grdGT As New GridExtensions.MyGridControl With {.Dock = DockStyle.Bottom, .Height = 40}
 
     Public Sub New()
         Controls.Add(grd)

@@ -10,7 +10,7 @@ Public Class frmTrialBalance
 
     Public DisplayOptions As ParamTrialBalance
     Public WithEvents grd As New GridExtensions.MyGridControl With {.Dock = DockStyle.Fill}
-    Friend WithEvents grdGT As New GridExtensions.MyGridControl With {.Dock = DockStyle.Bottom, .Height = 24}
+    Friend WithEvents grdGT As New GridExtensions.MyGridControl With {.Dock = DockStyle.Bottom, .Height = 40}
 
     Private Enum ECOL
         PARTICULARS = 1
