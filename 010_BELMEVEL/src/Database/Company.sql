@@ -1766,4 +1766,10 @@ CREATE TABLE tblReorderLevel (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, ItemID 
 GO
 INSERT INTO [Period] (Per_PeriodName) VALUES ('Days'), ('Months'), ('Weeks'), ('Years')
 GO
+-- w17b (001 reports R24-R46, more): the ageing styles the stock ageing options list
+-- (001 DlgCRStockAgeing.FillAgeingStyleCombo): the one the report ages by (Datas.StockAgeingAnalysisManager).
+CREATE PROCEDURE spAPReportsGetAgeingStyleInfo AS SELECT 1 AS StyleID, 'Days: 0-30, 31-60, 61-90, 91-180, over 180' AS AgeingName
+GO
+-- w17b: the stock items as the excise stock register's options list them (001 DlgCRExciseStockRegister: T_STOCKITEM).
+CREATE VIEW T_STOCKITEM AS SELECT ID AS StockItemID, Name AS ItemName FROM tblStockItem
 GO
