@@ -28,7 +28,7 @@ Partial Public Class frmColumnarRegister
         InitializeComponent()
         ' The designer declares the register's grids but never makes them.
         grd = New GridExtensions.MyGridControl With {.Name = "grd", .Dock = DockStyle.Fill}
-        grdGT = New GridExtensions.MyGridControl With {.Name = "grdGT", .Dock = DockStyle.Bottom, .Height = 24}
+        grdGT = New GridExtensions.MyGridControl With {.Name = "grdGT", .Dock = DockStyle.Bottom, .Height = 40}
         Controls.Add(grd)
         Controls.Add(grdGT)
         Text = GetReportTitle()
@@ -190,6 +190,9 @@ Partial Public Class frmColumnarRegister
         grd.Alpha(0, ECOL.VType) = "Vch Type"
         grd.ColWidth(ECOL.ID) = 0
         grd.ColWidth(ECOL.PARTICULARS) = 160
+        ' The totals sit under their columns.
+        grdGT.ColWidth(ECOL.ID) = 0
+        grdGT.ColWidth(ECOL.PARTICULARS) = 160
         grdGT.Alpha(0, ECOL.PARTICULARS) = "Grand Total"
         For c As Integer = 0 To ledgers.Length - 1
             grd.Alpha(0, ECOL.VType + 1 + c) = ledgers(c)
