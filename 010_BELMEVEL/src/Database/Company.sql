@@ -1766,6 +1766,20 @@ CREATE TABLE tblReorderLevel (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, ItemID 
 GO
 INSERT INTO [Period] (Per_PeriodName) VALUES ('Days'), ('Months'), ('Weeks'), ('Years')
 GO
+-- w19t (011 smart lists, restore): the ledger and group lists' Symbol is the record's ID (as the other
+-- lists' Symbol), the group list's Parent the parent group's Symbol (the lists add the addresses and
+-- the parent's name); a voucher deleted from the voucher window kept for Restore Deleted Data (TCHBU:
+-- its number and its rows as XML).
+ALTER TABLE LEDGER DROP COLUMN Symbol
+GO
+ALTER TABLE LEDGER ADD Symbol AS CAST(ID AS nvarchar(50))
+GO
+ALTER TABLE [Group] DROP COLUMN Symbol, Parent
+GO
+ALTER TABLE [Group] ADD Symbol AS CAST(GroupID AS nvarchar(50)), Parent AS CAST(NULLIF(ParentID, 0) AS nvarchar(50))
+GO
+ALTER TABLE TCHBU ADD VoucherNumber nvarchar(50) NULL, RowData nvarchar(max) NULL
+GO
 -- w17b (001 reports R24-R46, more): the ageing styles the stock ageing options list
 -- (001 DlgCRStockAgeing.FillAgeingStyleCombo): the one the report ages by (Datas.StockAgeingAnalysisManager).
 CREATE PROCEDURE spAPReportsGetAgeingStyleInfo AS SELECT 1 AS StyleID, 'Days: 0-30, 31-60, 61-90, 91-180, over 180' AS AgeingName
