@@ -68,18 +68,18 @@ Partial Class frmManufacturingJournal
     ''' </summary>
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.Frame1 = New BorderPanel With {.Name = "Frame1", .Dock = System.Windows.Forms.DockStyle.Top, .Height = 64}
-        Me.lbl_No = New Syncfusion.Windows.Forms.Tools.AutoLabel With {.Name = "lbl_No", .Text = "No.", .Location = New System.Drawing.Point(4, 8)}
+        Me.lbl_No = New Syncfusion.Windows.Forms.Tools.AutoLabel With {.AutoSize = True, .Name = "lbl_No", .Text = "No.", .Location = New System.Drawing.Point(4, 8)}
         Me.txtVoucherNo = New xpTextBoxFilter With {.Name = "txtVoucherNo", .Location = New System.Drawing.Point(40, 4), .Size = New System.Drawing.Size(90, 21)}
         Me.DTP_VoucherDate = New UI.Controls.TallyDate With {.Name = "DTP_VoucherDate", .Location = New System.Drawing.Point(140, 4), .Size = New System.Drawing.Size(100, 21)}
-        Me.lbl_ReferenceNo = New Syncfusion.Windows.Forms.Tools.AutoLabel With {.Name = "lbl_ReferenceNo", .Text = "Ref.", .Location = New System.Drawing.Point(250, 8)}
+        Me.lbl_ReferenceNo = New Syncfusion.Windows.Forms.Tools.AutoLabel With {.AutoSize = True, .Name = "lbl_ReferenceNo", .Text = "Ref.", .Location = New System.Drawing.Point(250, 8)}
         Me.txt_ReferenceNo = New xpTextBoxFilter With {.Name = "txt_ReferenceNo", .Location = New System.Drawing.Point(290, 4), .Size = New System.Drawing.Size(120, 21)}
-        Me.lbl_ProductName = New Syncfusion.Windows.Forms.Tools.AutoLabel With {.Name = "lbl_ProductName", .Text = "Product", .Location = New System.Drawing.Point(4, 38)}
+        Me.lbl_ProductName = New Syncfusion.Windows.Forms.Tools.AutoLabel With {.AutoSize = True, .Name = "lbl_ProductName", .Text = "Product", .Location = New System.Drawing.Point(4, 38)}
         Me.cboProductList = New xpComboBox With {.Name = "cboProductList", .Location = New System.Drawing.Point(60, 34), .Size = New System.Drawing.Size(150, 21)}
-        Me.lbl_Godown = New Syncfusion.Windows.Forms.Tools.AutoLabel With {.Name = "lbl_Godown", .Text = "Godown", .Location = New System.Drawing.Point(216, 38)}
+        Me.lbl_Godown = New Syncfusion.Windows.Forms.Tools.AutoLabel With {.AutoSize = True, .Name = "lbl_Godown", .Text = "Godown", .Location = New System.Drawing.Point(216, 38)}
         Me.cboGodownList = New xpComboBox With {.Name = "cboGodownList", .Location = New System.Drawing.Point(270, 34), .Size = New System.Drawing.Size(120, 21)}
-        Me.lbl_BatchName = New Syncfusion.Windows.Forms.Tools.AutoLabel With {.Name = "lbl_BatchName", .Text = "Batch", .Location = New System.Drawing.Point(396, 38)}
+        Me.lbl_BatchName = New Syncfusion.Windows.Forms.Tools.AutoLabel With {.AutoSize = True, .Name = "lbl_BatchName", .Text = "Batch", .Location = New System.Drawing.Point(396, 38)}
         Me.cboBatchList = New xpComboBox With {.Name = "cboBatchList", .Location = New System.Drawing.Point(436, 34), .Size = New System.Drawing.Size(100, 21)}
-        Me.lbl_Qty = New Syncfusion.Windows.Forms.Tools.AutoLabel With {.Name = "lbl_Qty", .Text = "Quantity", .Location = New System.Drawing.Point(542, 38)}
+        Me.lbl_Qty = New Syncfusion.Windows.Forms.Tools.AutoLabel With {.AutoSize = True, .Name = "lbl_Qty", .Text = "Quantity", .Location = New System.Drawing.Point(542, 38)}
         Me.txt_Qty = New xpTextBoxFilter With {.Name = "txt_Qty", .Location = New System.Drawing.Point(600, 34), .Size = New System.Drawing.Size(70, 21)}
         Me.lblNoOfQuantity = New System.Windows.Forms.Label With {.Name = "lblNoOfQuantity", .Location = New System.Drawing.Point(680, 38), .AutoSize = True}
         Me.Frame1.Controls.AddRange(New System.Windows.Forms.Control() {Me.lbl_No, Me.txtVoucherNo, Me.DTP_VoucherDate, Me.lbl_ReferenceNo, Me.txt_ReferenceNo, Me.lbl_ProductName, Me.cboProductList, Me.lbl_Godown, Me.cboGodownList, Me.lbl_BatchName, Me.cboBatchList, Me.lbl_Qty, Me.txt_Qty, Me.lblNoOfQuantity})

@@ -63,7 +63,7 @@ Partial Public Class frmPOS
 
     ''' <summary>Whether a ledger of that name exists under groups of the type.</summary>
     Private Function LineName_Local(ByVal ledgerName As String, ByVal groupType As LedgerGroupType) As Boolean
-        Dim dt As DataTable = New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT Name FROM LEDGER WHERE Name = @p0 AND GroupsID = @p1", ledgerName, CInt(groupType))
+        Dim dt As DataTable = New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT Name FROM LEDGER WHERE Name = @p0 AND ParentID = @p1", ledgerName, CInt(groupType))
         Return dt IsNot Nothing AndAlso dt.Rows.Count > 0
     End Function
 
@@ -85,7 +85,7 @@ Partial Public Class frmPOS
 
     ''' <summary>Creates a ledger of the name and type (normal or bill-wise) under Duties and Taxes.</summary>
     Private Sub CreateLedger_Local(ByVal ledgerName As String, ByVal ledType As Integer)
-        Call New Global.BELMEVEL.DBMisc().ExecSQLQuery("INSERT INTO LEDGER (Name, LedgerType, GroupsID) VALUES (@p0, @p1, @p2)", ledgerName, ledType, CInt(LedgerGroupType.Duties_Taxes))
+        Call New Global.BELMEVEL.DBMisc().ExecSQLQuery("INSERT INTO LEDGER (Name, LedgerType, ParentID) VALUES (@p0, @p1, @p2)", ledgerName, ledType, CInt(LedgerGroupType.Duties_Taxes))
     End Sub
 
     ''' <summary>
@@ -173,11 +173,13 @@ Partial Public Class frmPOS
     Public Sub New(ByVal VoucherTypeID As Integer)
         MyBase.New(VoucherTypeID)
         InitializeComponent()
+        Me.VoucherTypeId = VoucherTypeID
     End Sub
 
     Public Sub New(ByVal VoucherTypeAbbr As String, ByVal VoucherTypeID As Integer)
         MyBase.New(VoucherTypeAbbr, VoucherTypeID)
         InitializeComponent()
+        Me.VoucherTypeId = VoucherTypeID
 
     End Sub
 
@@ -673,13 +675,14 @@ Partial Public Class frmPOS
 
     ''' <summary>
     ''' Shows the saved invoice with this ID: its number and date, its items (the inventory lines of
-    ''' its sales line) and what its tenders took; 0 starts a new, numbered invoice.
+    ''' its sales line) and what its tenders took; 0 starts a new, numbered invoice dated as the screen.
     ''' </summary>
     Protected Overrides Sub LoadVoucher(ByVal iVouchersID As Integer)
         MyBase.LoadVoucher(iVouchersID)
         GridLoad()
         If iVouchersID = 0 Then
             GetPOSObject()
+            dtp_VoucherDate.Value = voucher.VoucherDate
             DisplayNewVoucherNumber()
         Else
             voucher = CType(DRADEREL.Voucher.GetVoucher(iVouchersID), DRADEREL.POSInvoice)
@@ -727,7 +730,7 @@ Partial Public Class frmPOS
     Protected Overrides Sub Save()
         MyClass.BeforeSaveVoucher(VoucherId)
         If Not grd.SaveGrid() Then Exit Sub
-        Dim salesLedger As DataRow() = dtLedgerName.Select("GroupsID = " & CInt(LedgerGroupType.Sales_Accounts))
+        Dim salesLedger As DataRow() = dtLedgerName.Select("ParentID = " & CInt(LedgerGroupType.Sales_Accounts))
         If salesLedger.Length = 0 OrElse mItems.Count = 0 Then
             ShowErrorMsgBox(If(mItems.Count = 0, BELMEVEL.ErrorCases.NoInventoryAllocation.ToString(), "No ledger under Sales Accounts."))
             Exit Sub

@@ -104,6 +104,7 @@ Partial Class frmPhysicalStock
         'pnlTop
         '
         Me.pnlTop.BorderColor = System.Drawing.SystemColors.WindowFrame
+        Me.pnlTop.Controls.Add(Me.lbl_VoucherTypeName)
         Me.pnlTop.Controls.Add(Me.pnlVoucherDate)
         Me.pnlTop.Controls.Add(Me.pnlTopMiddle)
         Me.pnlTop.Controls.Add(Me.pnlEffectiveDate)
@@ -179,6 +180,7 @@ Partial Class frmPhysicalStock
         'pnlTopMiddle
         '
         Me.pnlTopMiddle.Controls.Add(Me.lbl_No)
+        Me.pnlTopMiddle.Controls.Add(Me.txtVoucherNo)
         Me.pnlTopMiddle.Controls.Add(Me.pnlOptionalPostDated)
         Me.pnlTopMiddle.Controls.Add(Me.lbl_MfgMaterial)
         resources.ApplyResources(Me.pnlTopMiddle, "pnlTopMiddle")

@@ -40,11 +40,11 @@ Public Class frmRecurr
 
     ''' <summary>The ledgers under expense groups (Nature 2), the expense of the sample entry.</summary>
     Private Function GetExpenseLedgerDataTable() As DataTable
-        Return New DBMisc().GetDataTableSQL("SELECT l.ID, l.Name FROM LEDGER l INNER JOIN [Group] g ON g.GroupID = l.GroupsID WHERE g.Nature = 2 ORDER BY l.Name")
+        Return New DBMisc().GetDataTableSQL("SELECT l.ID, l.Name FROM LEDGER l INNER JOIN [Group] g ON g.GroupID = l.ParentID WHERE g.Nature = 2 ORDER BY l.Name")
     End Function
     ''' <summary>The cash and bank ledgers (Cash-in-hand, Bank Accounts, Bank OD A/c) the expense is paid from.</summary>
     Private Function GetLedgerDataTable() As DataTable
-        Return New DBMisc().GetDataTableSQL("SELECT ID, Name FROM LEDGER WHERE GroupsID IN (210, 220, 110) ORDER BY Name")
+        Return New DBMisc().GetDataTableSQL("SELECT ID, Name FROM LEDGER WHERE ParentID IN (210, 220, 110) ORDER BY Name")
     End Function
 
     Private Function ValidateGrid(ByRef iRow As Integer, ByRef iCol As Integer, ByVal sValue As String) As Boolean

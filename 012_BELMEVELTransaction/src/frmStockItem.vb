@@ -16,9 +16,9 @@ Namespace Global.BELMEVEL.BL.Inventory
             Return New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT i.ID AS StockItemID, i.Name AS StockItemName, i.Partnumber AS STOCKITEMBARCODE FROM tblStockItem i ORDER BY i.Name")
         End Function
 
-        ''' <summary>The ledgers the POS ledger combo lists as of the date (ID, Name, GroupsID: the group they are under).</summary>
+        ''' <summary>The ledgers the POS ledger combo lists as of the date (ID, Name, ParentID: the group they are under).</summary>
         Public Shared Function FillLedgerCombo(ByVal asOn As Date) As DataTable
-            Return New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT ID, Name, GroupsID FROM LEDGER ORDER BY Name")
+            Return New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT ID, Name, ParentID FROM LEDGER ORDER BY Name")
         End Function
     End Class
 End Namespace

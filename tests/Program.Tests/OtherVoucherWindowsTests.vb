@@ -114,7 +114,7 @@ Public Class OtherVoucherWindowsTests
 
     <Fact>
     Public Sub APOSBillWithTwoItemsPaidByATenderIsSavedWithItsItemsAndTheChangeGivenBackAndReopens()
-        db.Execute("HomeCo", "INSERT INTO tblStockItem (Name) VALUES ('Pen')", "INSERT INTO tblStockItem (Name) VALUES ('Notebook')", "INSERT INTO LEDGER (Name, GroupsID) VALUES ('Counter Sales', 230)", "INSERT INTO LEDGER (Name, GroupsID) VALUES ('Till', 210)", "INSERT INTO tblTender (Name, LedgerID) SELECT 'Cash tender', ID FROM LEDGER WHERE Name = 'Till'")
+        db.Execute("HomeCo", "INSERT INTO tblStockItem (Name) VALUES ('Pen')", "INSERT INTO tblStockItem (Name) VALUES ('Notebook')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Counter Sales', 230)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Till', 210)", "INSERT INTO tblTender (Name, LedgerID) SELECT 'Cash tender', ID FROM LEDGER WHERE Name = 'Till'")
         WithMain(Sub(main)
                      Dim f As Form = OpenFromGallery(main, "POS Invoice")
                      f.Controls.Find("dtp_VoucherDate", True).Single().Text = "10/06/2027"
@@ -210,7 +210,7 @@ Public Class OtherVoucherWindowsTests
 
     <Fact>
     Public Sub RecurringVouchersShareTheAmountOverTheRangeSkippingHolidaysAndAreSavedAsPayments()
-        db.Execute("HomeCo", "INSERT INTO LEDGER (Name, GroupsID) VALUES ('Office Tea', 280)", "INSERT INTO LEDGER (Name, GroupsID) VALUES ('Petty Cash', 210)")
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Office Tea', 280)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Petty Cash', 210)")
         WithMain(Sub(main)
                      Dim f As Form = OpenFromGallery(main, "Recurring Vouchers")
                      CType(Field(f, "cmbExpense"), ComboBox).Text = "Office Tea"
