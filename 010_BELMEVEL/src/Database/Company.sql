@@ -1655,3 +1655,115 @@ GO
 -- tenders of 013's tender master (tblTender) with the ledger each tender is paid into.
 CREATE VIEW SALESTYPE AS SELECT ID AS SALESTYPECODE, Name AS SALESTYPEDESC, LedgerID FROM tblTender
 GO
+
+-- w13 (013 master tools on the tables the screens write: the Excel ledger list reads the ledgers
+-- the ledger screen keeps in LEDGER)
+DROP TABLE S_MST_LEDGER
+GO
+CREATE VIEW S_MST_LEDGER AS SELECT ID AS MNUMBER, Name AS Lm_Name FROM LEDGER
+GO
+-- The stock items the Excel stock item import adds to tblStockItem, with the stock groups, categories,
+-- manufacturers, units of measure, alternate units and VAT classes it looks up or adds (013 ImportFromExcel.ImportStockItem).
+ALTER TABLE tblStockItem ADD StockGroupName nvarchar(255) NULL, StockCategoryName nvarchar(255) NULL, ManufacturerName nvarchar(255) NULL, ReorderLevel decimal(18,4) NULL, StockUOMCoefficient decimal(18,4) NULL, NumberOfUnits decimal(18,4) NULL, BatchApplicable bit NULL, SerialApplicable bit NULL, RateOfConversion decimal(18,4) NULL, UOM nvarchar(50) NULL, ConversionRate decimal(18,4) NULL, ActivateOn datetime NULL, CreatedOn datetime NULL, CreatedBy nvarchar(255) NULL, ModifiedOn datetime NULL, ModifiedBy nvarchar(255) NULL, Tax_ID int NULL, TaxName nvarchar(255) NULL, HSCode nvarchar(50) NULL, SubItemOf nvarchar(255) NULL
+GO
+ALTER TABLE StockGroup ADD Active bit NULL
+GO
+ALTER TABLE tblStockCategory ADD Active bit NULL
+GO
+ALTER TABLE tblManufacturer ADD Active bit NULL
+GO
+ALTER TABLE tblUnitOfMeasurements ADD Active bit NULL, AddNew bit NULL, UQC nvarchar(50) NULL, UnitOfMeasure nvarchar(100) NULL, BaseUnitID int NULL, AlternateUnitID int NULL, CoefficientOfUnit decimal(18,4) NULL, Narration nvarchar(255) NULL
+GO
+CREATE TABLE AlternateUnits (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, BaseUnit nvarchar(50) NULL, AlternateUnit nvarchar(50) NULL, ConversionForBase decimal(18,4) NULL, ReorderValue decimal(18,4) NULL)
+GO
+CREATE TABLE Taxes (Tax_ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, TaxName nvarchar(255) NULL, Active bit NULL)
+GO
+
+-- w14 (012 voucher entry, continued): the print definitions a voucher prints with (012 GridContainerNew.GetInvoiceParameters):
+-- margins and page width/height in tenths of a millimetre, paper name, orientation, printer; a voucher without one prints on A4.
+CREATE TABLE PrintDefinitionDetails (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, leftmargin int NULL, rightmargin int NULL, topmargin int NULL, bottommargin int NULL, pagesize nvarchar(50) NULL, width int NULL, height int NULL, orientation nvarchar(20) NULL, printer nvarchar(255) NULL)
+GO
+-- The item rate lookup of an invoice line (012 ItemPrice): the item lines of the saved vouchers with their party
+-- (belmeVelTrn_Stock), the sales-side (_tinv: sales, credit notes) and purchase-side (tinv: purchases, debit notes)
+-- vouchers, the voucher types with their side (1 sales, -1 purchase), the ledger discounts and the items' standard
+-- selling/buying rates (none kept yet).
+CREATE VIEW belmeVelTrn_Stock AS SELECT i.VouchersID AS VoucherID, i.StockItemsID AS ItemCode, i.Rate AS rate, CAST(0 AS decimal(18,4)) AS DiscountPercentage, i.InventoryAllocationID AS vch_num, v.PartyLedgerID AS ledgercode FROM InventoryAllocation i INNER JOIN Vouchers v ON v.VouchersID = i.VouchersID
+GO
+CREATE VIEW _tinv AS SELECT v.VouchersID AS Vch_code, v.VoucherTypesID AS VchType, v.IsCancelled AS Cancelled, v.VoucherDate AS Vch_Date, v.VouchersID AS vch_num, CAST(NULL AS int) AS LedConDisId FROM Vouchers v INNER JOIN VoucherType t ON t.VoucherType_Id = v.VoucherTypesID WHERE t.TypeOfVoucher IN (20, 2)
+GO
+CREATE VIEW tinv AS SELECT v.VouchersID AS Vch_code, v.VoucherTypesID AS VchType, v.IsCancelled AS Cancelled, v.VoucherDate AS Vch_Date, v.VouchersID AS vch_num, CAST(NULL AS int) AS LedConDisId FROM Vouchers v INNER JOIN VoucherType t ON t.VoucherType_Id = v.VoucherTypesID WHERE t.TypeOfVoucher IN (11, 3)
+GO
+CREATE VIEW belmeVelMst_Type AS SELECT VoucherType_Id AS Vouchernumber, CASE WHEN TypeOfVoucher IN (11, 3) THEN -1 ELSE 1 END AS SalesOrPurchase FROM VoucherType
+GO
+CREATE VIEW tacc AS SELECT VoucherType_Id AS Vch_Type FROM VoucherType
+GO
+CREATE TABLE tLedConDis_Trn (LedConDis_Id int IDENTITY(1,1) NOT NULL PRIMARY KEY, LedgerID int NULL, DiscountPercentage decimal(18,4) NULL)
+GO
+CREATE TABLE belmeVelMst_Stock (ItemCode int NOT NULL PRIMARY KEY, SellingRate decimal(18,4) NULL, PurchaseRate decimal(18,4) NULL, SellingDiscount decimal(18,4) NULL, PurchaseDiscount decimal(18,4) NULL)
+GO
+-- w18b (003 payroll, the rest): a leave type's encashment, carry-forward and half-day rules (frmLeave,
+-- names as 003 LeaveDataset's leave master).
+ALTER TABLE LeaveMaster ADD Encashment bit NOT NULL DEFAULT 0
+GO
+ALTER TABLE LeaveMaster ADD CarryForward bit NOT NULL DEFAULT 0
+GO
+ALTER TABLE LeaveMaster ADD HalfDay bit NOT NULL DEFAULT 0
+GO
+ALTER TABLE LeaveMaster ADD MaxEncashment decimal(18,2) NULL
+GO
+ALTER TABLE LeaveMaster ADD MaxCarryForward decimal(18,2) NULL
+GO
+ALTER TABLE LeaveMaster ADD AddRate decimal(18,2) NULL
+GO
+-- The employee list (003 frmListOfEmployees, CS_PayrollProcess): the employees under the numeric
+-- employeeID the list selects by, then their code and the rest of EmployeeMaster.
+CREATE VIEW employees AS SELECT EmpID AS employeeID, EmployeeID AS Code, FullName, Title, CompID, JoinDate, ConfirmDate, RetireDate, LeftDate, BirthDate, Gender, MaritalStatus, BloodGroup, WorkStatus, Payment, ModeOfPayment, CategoryID, DeptID, DesignationID, GradeID, LocationID, WeeklyOffID, HSID, IsOverTime, isActive, Address, PermanentAddress, PhoneNo, EMailID, NoOfChildren, BankName, Branch, AccountNo, PANNo, PTaxNo, ESICNo, PFNo, PassportNumber, CountryOfIssue, PassportExpiryDate, VisaNumber, VisaExpiryDate, WorkPermitNumber, ContractStartDate, ContractExpiryDate, Remark FROM EmployeeMaster
+GO
+-- A day's in and out time of an employee (003 Attendance, the employee-wise attendance screen).
+CREATE PROCEDURE gen_ins_D_AttendanceDetails
+    @D_Attendance_DailyID int, @InTime datetime, @OutTime datetime, @IS_LOCKED bit
+AS
+BEGIN
+    INSERT INTO D_Attendance_Details (D_Attendance_DailyID, InTime, OutTime, IS_LOCKED) VALUES (@D_Attendance_DailyID, @InTime, @OutTime, @IS_LOCKED)
+END
+GO
+CREATE PROCEDURE gen_del_DailyAttendanceDetailsByDailyID
+    @D_Attendance_DailyID int
+AS
+BEGIN
+    DELETE FROM D_Attendance_Details WHERE D_Attendance_DailyID = @D_Attendance_DailyID
+END
+GO
+-- w16b (001 reports R1-R23, stock summary): the stock movements the stock valuation works through
+-- (004 GetStockVouchers, ValuationMethodFactory): each item's opening balance (tblStockItem, dated
+-- before any voucher), then the stock lines of live vouchers, inward positive at their rate, outward
+-- negative (valued by the method).
+CREATE VIEW StockVouchers AS
+SELECT ID AS StockItemID, CAST('1900-01-01' AS datetime) AS VoucherDate, Openingbalance AS ActualQty, Openingrate AS Rate, Openingvalue AS Amount, CAST(NULL AS nvarchar(50)) AS TrackingNumber FROM tblStockItem WHERE Openingbalance <> 0
+UNION ALL
+SELECT StockItemsID, VoucherDate, Direction * Quantity, CASE WHEN Direction = 1 THEN Rate ELSE 0 END, CASE WHEN Direction = 1 THEN Amount ELSE 0 END, CAST(NULL AS nvarchar(50)) FROM StockVoucherLines WHERE Direction <> 0
+GO
+-- w12b (013 masters M1-M16, part 2): the stock item's group and category (013 StockItem.ParentGroupID/
+-- CategoryID; its units are UnitID/AlternateID); the primary stock group every group sits under
+-- (013 Constants.PRIMARY_STOCK_GROUP_ID = 1, StockGroup.InternalSave).
+ALTER TABLE tblStockItem ADD Parentgroupid int NULL
+GO
+ALTER TABLE tblStockItem ADD Categoryid int NULL
+GO
+SET IDENTITY_INSERT StockGroup ON;
+INSERT INTO StockGroup (StockGroupID, Name, ParentID) VALUES (1, 'Primary', 0)
+SET IDENTITY_INSERT StockGroup OFF
+GO
+-- w12b: the re-order levels of the items (013 frmReorderLevel: lib/Items/GetReorderLevelData.sql, Save) and
+-- the lists its grid names: periods (019 eReOrderPeriod), proportion types, priorities (RangeID).
+CREATE TABLE [Period] (Per_PeriodID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Per_PeriodName nvarchar(50) NULL)
+GO
+CREATE TABLE ProportionType (Proportion_Type_Id int IDENTITY(1,1) NOT NULL PRIMARY KEY, Proportion_Type_Name nvarchar(50) NULL)
+GO
+CREATE TABLE Priority_Type (RangeID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Priority nvarchar(50) NULL)
+GO
+CREATE TABLE tblReorderLevel (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, ItemID int NULL, Per_PeriodID int NULL, ProportionType_Id int NULL, Per_PriorityId int NULL, HighConsumption decimal(18,4) NULL, LowConsumption decimal(18,4) NULL)
+GO
+INSERT INTO [Period] (Per_PeriodName) VALUES ('Days'), ('Months'), ('Weeks'), ('Years')
+GO
+GO

@@ -1,0 +1,243 @@
+Imports BELMEVEL
+Imports BELMEVEL.Reports
+
+''' <summary>
+''' More of reports R1-R23 over ReportCo (see ReportsR1Tests for its vouchers). As at 31-Dec-2026:
+''' Capital Cr 50000, Cash Dr 21000, State Bank Dr 27000, Ravi Dr 8000, Furniture Dr 7000,
+''' Mehta Dr 4000 (a creditor paid in advance), Rent Dr 3000, Sales Cr 20000: profit 17000.
+''' </summary>
+Partial Public Class ReportsR1Tests
+
+    <Fact>
+    Public Sub R8BalanceSheetBalancesLiabilitiesAndProfitWithAssets()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("BalanceSheet")
+                     Customize(main, Sub(dlg)
+                                         Period(dlg, New Date(2026, 1, 1), New Date(2026, 12, 31))
+                                         CType(Field(dlg, "chkDetailed"), CheckBox).Checked = True
+                                     End Sub)
+                     Assert.Equal(New String() {"Capital Account 50000 Fixed Assets 7000", "Capital 50000 Furniture 7000", "Current Liabilities -4000 Current Assets 56000",
+                                                "Mehta Supplies -4000 Cash 21000", "Profit & Loss A/c 17000 Ravi Traders 8000", "State Bank 27000"},
+                                  Rows(Grid(report, "grd"), 1, 2, 3, 4).Select(Function(x) String.Join(" ", x.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries))).ToArray())
+                     Assert.Equal(63000D, Grid(report, "grdGT").Float(0, 2))
+                     Assert.Equal(63000D, Grid(report, "grdGT").Float(0, 4))
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub R13VoucherRegisterCountsTheVouchersOfATypeMonthByMonth()
+        db.Execute("ReportCo", "UPDATE Vouchers SET VoucherTypesID = 1 WHERE VoucherNumber LIKE 'P-%'")
+        WithMain(Sub(main)
+                     Dim report As Form = Open("VoucherRegister")
+                     Dim grd As GridExtensions.MyGridControl = Grid(report, "grd")
+                     Assert.Equal({"November 2026 1 0", "December 2026 4 0", "Grand Total 5 0"}, Rows(grd, 1, 2, 3).Skip(10))
+                     Customize(main, Sub(dlg)
+                                         Period(dlg, New Date(2026, 11, 1), New Date(2026, 12, 31))
+                                         CType(Field(dlg, "cboVchType"), BELMEVEL.UI.Controls.AutoCompleteCombo).SelectedIndex = 1
+                                     End Sub)
+                     Assert.Equal({"November 2026 1 0", "December 2026 1 0", "Grand Total 2 0"}, Rows(grd, 1, 2, 3))
+                     Assert.Equal("Voucher Register: Payment", report.Text)
+                 End Sub)
+    End Sub
+
+    ''' <summary>Bill INV-1 of Ravi Traders: raised by the sales journal J-2 (20000), 12000 of it received by R-1, both on 15-Dec-2026.</summary>
+    Private Shared Sub AddBillINV1()
+        db.Execute("ReportCo", "INSERT INTO BillAllocations (VouchersID, LedgerID, Name, BillType, Amount, BillDate) SELECT VouchersID, (SELECT ID FROM LEDGER WHERE Name = 'Ravi Traders'), 'INV-1', CASE WHEN VoucherNumber = 'J-2' THEN 2 ELSE 1 END, Amount, VoucherDate " &
+                   "FROM (SELECT v.VouchersID, v.VoucherNumber, v.VoucherDate, a.Amount FROM Vouchers v INNER JOIN AccountingAllocations a ON a.VouchersID = v.VouchersID AND a.LedgerID = (SELECT ID FROM LEDGER WHERE Name = 'Ravi Traders')) x " &
+                   "WHERE VoucherNumber IN ('J-2', 'R-1') AND NOT EXISTS (SELECT 1 FROM BillAllocations WHERE Name = 'INV-1')")
+    End Sub
+
+    <Fact>
+    Public Sub R3BillsReceivableListsTheDebtorsPendingBills()
+        AddBillINV1()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("BillsReceivables")
+                     Assert.Equal({"Ravi Traders", "12/15/2026 INV-1 0 8000 Dr", "Sub Total 8000 Dr"}, Rows(Grid(report, "grd"), 4, 5, 7, 8, 9, 10).Skip(1).Select(Function(x) String.Join(" ", x.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries))))
+                     Customize(main, Sub(dlg) Period(dlg, New Date(2026, 1, 1), New Date(2026, 12, 14)))
+                     Assert.Equal(0D, Grid(report, "grdGT").Float(0, 9))
+                 End Sub)
+    End Sub
+    ''' <summary>The rows of the report's grid, their cells' texts joined by single blanks.</summary>
+    Private Shared Function Lines(ByVal report As Form, ByVal ParamArray cols() As Integer) As String()
+        Return Rows(Grid(report, "grd"), cols).Select(Function(x) String.Join(" ", x.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries))).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub R11CashFlowAndReceiptsAndPaymentsTakeTheCashAndBankLines()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("CashFlow")
+                     Assert.Equal({"Sundry Debtors 12000 Fixed Assets 7000", "Ravi Traders 12000 Furniture 7000", "Indirect Expenses 3000", "Rent 3000", "Sundry Creditors 4000", "Mehta Supplies 4000"}, Lines(report, 1, 2, 3, 4))
+                     Assert.Equal(-2000D, Grid(report, "grdGT").Float(1, 2))
+                     Customize(main, Sub(dlg)
+                                         Period(dlg, New Date(2026, 12, 1), New Date(2026, 12, 31))
+                                         CType(Field(dlg, "chkDetailed"), CheckBox).Checked = False
+                                     End Sub)
+                     Assert.Equal({"Sundry Debtors 12000 Fixed Assets 7000", "Indirect Expenses 3000"}, Lines(report, 1, 2, 3, 4))
+                     report = Open("ReceiptAndPayment")
+                     Customize(main, Sub(dlg) Period(dlg, New Date(2026, 12, 1), New Date(2026, 12, 31)))
+                     ' Cash 50000 less 4000 paid to Mehta in November; at the end 21000 cash and 27000 in the bank.
+                     Assert.Equal({"Opening Balance 46000 Fixed Assets 7000", "Sundry Debtors 12000 Furniture 7000", "Ravi Traders 12000 Indirect Expenses 3000", "Rent 3000", "Closing Balance 48000"}, Lines(report, 1, 2, 3, 4))
+                     Assert.Equal(58000D, Grid(report, "grdGT").Float(0, 4))
+                 End Sub)
+    End Sub
+    <Fact>
+    Public Sub R11FundFlowSetsTheProfitAndLongTermMovesAgainstTheWorkingCapital()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("FundFlow")
+                     ' 2026: profit 17000; furniture bought 7000; working capital from 50000 (cash) to 60000 (56000 current assets, Mehta 4000 paid in advance).
+                     Assert.Equal({"Nett Profit 17000 Fixed Assets 7000", "Furniture 7000", "Increase in Working Capital 10000"}, Lines(report, 1, 2, 3, 4))
+                     Assert.Equal(17000D, Grid(report, "grdGT").Float(0, 4))
+                     Customize(main, Sub(dlg) Period(dlg, New Date(2025, 12, 1), New Date(2025, 12, 31)))
+                     Assert.Equal({"Capital Account 50000 Increase in Working Capital 50000", "Capital 50000"}, Lines(report, 1, 2, 3, 4))
+                 End Sub)
+    End Sub
+    <Fact>
+    Public Sub R10RatioAnalysisWorksTheRatiosOutOfTheGroups()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("RatioAnalysis")
+                     Dim shown As String() = Lines(report, 1, 2)
+                     ' Current assets 56000 (cash 21000, bank 27000, Ravi 8000), current liabilities -4000 (Mehta paid in advance); sales 20000, rent 3000.
+                     Assert.Contains("Working Capital 60000", shown)
+                     Assert.Contains("Nett Profit 17000", shown)
+                     Assert.Contains("Current Ratio -14.00 :1", shown)
+                     Assert.Contains("Nett Profit % 85.00 %", shown)
+                     Customize(main, Sub(dlg) Period(dlg, New Date(2025, 12, 1), New Date(2025, 12, 31)))
+                     shown = Lines(report, 1, 2)
+                     Assert.Contains("Working Capital 50000", shown)
+                     Assert.Contains("Nett Profit 0", shown)
+                 End Sub)
+    End Sub
+    ''' <summary>Answers the next property-grid options dialog (ReportCustomize) a report opens with answer, then OK.</summary>
+    Private Shared Function OnReportCustomize(ByVal answer As Action(Of Object)) As Timer
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim dlg As ReportCustomize = Application.OpenForms.OfType(Of ReportCustomize)().FirstOrDefault()
+                               If dlg Is Nothing Then Return
+                               t.Stop()
+                               answer(dlg.Controls.OfType(Of PropertyGrid)().First().SelectedObject)
+                               dlg.Controls.OfType(Of Button)().First().PerformClick()
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    <Fact>
+    Public Sub R15DepreciationRunsOverThePeriodItsOptionsGive()
+        WithMain(Sub(main)
+                     Dim report As Form
+                     ' Furniture 7000 at 10 % a year, bought 15-Dec-2026: 17 days to the 31st, 6 to the 20th.
+                     Using OnReportCustomize(Sub(o)
+                                                 CType(o, ParamDepreciation).BeginDate = New Date(2026, 12, 1)
+                                                 CType(o, ParamDepreciation).EndDate = New Date(2026, 12, 31)
+                                             End Sub)
+                         report = Open("Depreciation")
+                     End Using
+                     Assert.Equal({"Furniture 10.00 0.00 32.60 0 32.60"}, Lines(report, 1, 2, 3, 4, 5, 6))
+                     Using OnReportCustomize(Sub(o) CType(o, ParamDepreciation).EndDate = New Date(2026, 12, 20))
+                         Press(main, Keys.F12)
+                     End Using
+                     Assert.Equal({"Furniture 10.00 0.00 11.51 0 11.51"}, Lines(report, 1, 2, 3, 4, 5, 6))
+                 End Sub)
+    End Sub
+    <Fact>
+    Public Sub R13VoucherExtractTotalsTheLedgersOfAVoucherType()
+        db.Execute("ReportCo", "UPDATE Vouchers SET VoucherTypesID = 1 WHERE VoucherNumber LIKE 'P-%'")
+        WithMain(Sub(main)
+                     Dim report As Form = Open("VoucherExtract")
+                     Assert.Equal(71000D, Grid(report, "grdGT").Float(0, 5))
+                     Customize(main, Sub(dlg)
+                                         Period(dlg, New Date(2026, 12, 1), New Date(2026, 12, 31))
+                                         CType(Field(dlg, "cboVchType"), BELMEVEL.UI.Controls.AutoCompleteCombo).SelectedIndex = 1
+                                     End Sub)
+                     ' The payment of 15 December: rent 3000 and furniture 7000 from the bank.
+                     Assert.Equal({"Bank Accounts 10000", "State Bank 10000", "Fixed Assets 7000", "Furniture 7000", "Indirect Expenses 3000", "Rent 3000"}, Lines(report, 4, 5, 6))
+                     Assert.Equal(10000D, Grid(report, "grdGT").Float(0, 6))
+                 End Sub)
+    End Sub
+    <Fact>
+    Public Sub R18StatisticsCountsTheVouchersOfThePeriodAndTheMasters()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("Statistics")
+                     Assert.Contains("Total 5", Lines(report, 1, 2))
+                     Assert.Contains("Ledgers 8", Lines(report, 3, 4))
+                     Customize(main, Sub(dlg) Period(dlg, New Date(2025, 12, 1), New Date(2025, 12, 31)))
+                     Assert.Contains("Total 1", Lines(report, 1, 2))
+                 End Sub)
+    End Sub
+    <Fact>
+    Public Sub R20LetterOfCreditShowsTheLCTheLCScreenSaved()
+        WithMain(Sub(main)
+                     If db.Query("ReportCo", "SELECT iLCMasterId FROM tblLCMaster WHERE LCName = 'Import LC 1'").Rows.Count = 0 Then
+                         Call New BELMEVEL.Masters.MasterFactory().Show(WID.Masters.LCManagement.LCMaster)
+                         Dim lc As Form = main.MdiChildren.Single(Function(f) f.GetType().Name = "frmLCMaster")
+                         Press(lc, Keys.Alt Or Keys.C)
+                         CType(Field(lc, "txtName"), Control).Text = "Import LC 1"
+                         Press(lc, Keys.Control Or Keys.A)
+                         lc.Close()
+                     End If
+                     Dim report As Form = Open("LetterOfCreditBangladesh")
+                     Assert.Equal("Letter of Credit Import LC 1", Lines(report, 1, 2)(0))
+                     Customize(main, Sub(dlg) CType(Field(dlg, "txtTitle"), TextBox).Text = "LC Import LC 1")
+                     Assert.Equal("LC Import LC 1", report.Text)
+                 End Sub)
+    End Sub
+    <Fact>
+    Public Sub R5PaymentPerformanceAveragesTheDaysTheDebtorsTookToPay()
+        AddBillINV1()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("GroupPaymentPerformance")
+                     Assert.Equal({"Ravi Traders 20000 12000 8000 0"}, Lines(report, 1, 2, 3, 4, 5))
+                     Customize(main, Sub(dlg)
+                                         Dim groups As BELMEVEL.UI.Controls.AutoCompleteCombo = CType(Field(dlg, "cboGroupName"), BELMEVEL.UI.Controls.AutoCompleteCombo)
+                                         groups.SelectedIndex = groups.FindStringExact("Sundry Creditors")
+                                     End Sub)
+                     Assert.Empty(Lines(report, 1))
+                 End Sub)
+    End Sub
+End Class
+
+''' <summary>
+''' The stock reports of R1-R23 over StockCo (see ReportsR24Tests for its items and vouchers). To
+''' 15-Dec-2026: Widget A 20 @ 40 + 10 @ 50 in, 4 out; Gadget B 10 @ 90 + 5 @ 100 in, 2 out.
+''' </summary>
+Partial Public Class ReportsR24Tests
+
+    <Fact>
+    Public Sub R22StockSummaryValuesTheClosingStockByTheChosenMethod()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("StockSummaryNew")
+                     Dim grd As Syncfusion.Windows.Forms.Grid.GridControl = CType(Field(report, "grd"), Syncfusion.Windows.Forms.Grid.GridControl)
+                     Dim gt As GridExtensions.MyGridControl = CType(Field(report, "grdGT"), GridExtensions.MyGridControl)
+                     Assert.Equal({"Gadget B 10 900 5 500 2", "Widget A 20 800 10 500 4"}, Rows(grd, 1, 2, 3, 4, 5, 6))
+                     ' Average cost: Widget A 26 @ 1300/30, Gadget B 13 @ 1400/15.
+                     Assert.Equal(2340D, Math.Round(CDec(gt.Float(0, 9)), 2))
+                     Customize(main, Sub(dlg) CType(Field(dlg, "cboValuation"), BELMEVEL.UI.Controls.AutoCompleteCombo).Text = "FIFO Cost")
+                     ' First in, first out: Widget A 16 @ 40 + 10 @ 50, Gadget B 8 @ 90 + 5 @ 100; outwards 160 + 180.
+                     Assert.Equal(2360D, CDec(gt.Float(0, 9)))
+                     Assert.Equal(340D, CDec(gt.Float(0, 7)))
+                 End Sub)
+    End Sub
+    <Fact>
+    Public Sub R23PhysicalStockWorksheetListsTheBookStockToCount()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("PhysicalStockWorksheet")
+                     Dim grd As Syncfusion.Windows.Forms.Grid.GridControl = CType(Field(report, "grd"), Syncfusion.Windows.Forms.Grid.GridControl)
+                     Assert.Equal({"Gadget B 13", "Widget A 26"}, Rows(grd, 1, 2))
+                     Customize(main, Sub(dlg) Period(dlg, New Date(2026, 1, 1), New Date(2026, 12, 7)))
+                     ' Before the sale of 10 December: the openings and what was bought on the 5th.
+                     Assert.Equal({"Gadget B 15 1400", "Widget A 30 1300"}, Rows(grd, 1, 2, 4))
+                 End Sub)
+    End Sub
+    <Fact>
+    Public Sub R13InventoryExtractTotalsTheItemsAVoucherTypeMoved()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("InventoryExtract")
+                     Dim grd As Syncfusion.Windows.Forms.Grid.GridControl = CType(Field(report, "grd"), Syncfusion.Windows.Forms.Grid.GridControl)
+                     Assert.Equal({"Gadget B 5 100 500 2 200 400", "Widget A 10 50 500 4 80 320"}, Rows(grd, 1, 2, 3, 4, 5, 6, 7))
+                     Customize(main, Sub(dlg) CType(Field(dlg, "cboVchType"), BELMEVEL.UI.Controls.AutoCompleteCombo).SelectedIndex = 5)
+                     ' Sales only: what went out on S-1.
+                     Assert.Equal({"Gadget B 0 0 0 2 200 400", "Widget A 0 0 0 4 80 320"}, Rows(grd, 1, 2, 3, 4, 5, 6, 7))
+                     Assert.Equal(720D, CDec(CType(Field(report, "grdGT"), GridExtensions.MyGridControl).Float(0, 7)))
+                 End Sub)
+    End Sub
+End Class
