@@ -42,7 +42,7 @@ Namespace Global.BELMEVEL.Common
 
         ''' <summary>The ledgers as the combos list them (the first column is the id; LedgerName the text).</summary>
         Public Function LedgerC() As DataTable
-            Return New DBMisc().GetDataTableSQL("SELECT * FROM Ledger ORDER BY LedgerName")
+            Return New DBMisc().GetDataTableSQL("SELECT ID, Name AS LedgerName FROM LEDGER ORDER BY Name")
         End Function
 
         ''' <summary>The currencies as the combos list them (the first column is the id; CCYISOCode the code).</summary>

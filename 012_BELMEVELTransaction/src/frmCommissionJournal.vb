@@ -125,11 +125,13 @@ Public Class frmCommissionJournal
         InitializeComponent()
         ' Add any initialization after the InitializeComponent() call.
         Common.FormStateMaintainer.SetDetails(Me)
+        VoucherTypeID = CInt(New Global.BELMEVEL.DBMisc().ExecuteQueryReturnField("SELECT ISNULL(MIN(VoucherType_Id), 0) FROM VoucherType WHERE TypeOfVoucher = @p0", CInt(Global.BELMEVEL.Masters.General1.VouchTypeMaster.Journal)))
     End Sub
 
+    ''' <summary>The journal with this ID, shown once the screen has loaded.</summary>
     Public Sub New(ByVal iVouchersID As Integer)
-        InitializeComponent()
-        Common.FormStateMaintainer.SetDetails(Me)
+        Me.New("frmCommissionJournal")
+        VouchersID = iVouchersID
     End Sub
 
 #End Region
@@ -293,6 +295,7 @@ Public Class frmCommissionJournal
 
             ' Init
             Me.DTP_VoucherDate.Value = Me.StartDateTime
+            Me.dtFilterDate.Value = Me.StartDateTime
 
             ' Load Grid
             GridLoad()
@@ -312,6 +315,8 @@ Public Class frmCommissionJournal
             FillAgentCombo()
             FillCurrencyCombo()
             FillDataAsPerAgent()
+            AddHandler cboAgentName.SelectedValueChanged, AddressOf cboAgentName_SelectedValueChanged
+            If VouchersID > 0 Then LoadVoucher(VouchersID)
 
             _IsFirstTime = False
 
@@ -346,8 +351,38 @@ Public Class frmCommissionJournal
 #End Region
 
 #Region "FillData"
+    ''' <summary>
+    ''' Shows the journal on screen: a new one is numbered and lists the agent's sales vouchers; a
+    ''' saved one shows its number, date, reference and narration, its expense (debit) and agent
+    ''' (credit) ledgers and, against the agent's sales vouchers, the commission booked on each
+    ''' (the agent line's bill allocations, named by the sales voucher's number).
+    ''' </summary>
     Private Sub FillData(ByVal iVouchersID As Integer, Optional ByVal IsFromLoadVoucher As Boolean = False)
-
+        If iVouchersID = 0 Then
+            txtVoucherNo.Text = GetNewVoucherNumber(DTP_VoucherDate.Value, VoucherTypeID)
+            FillDataAsPerAgent()
+            Exit Sub
+        End If
+        _FillActive = False
+        With XE
+            txtVoucherNo.Text = .VoucherNumber
+            DTP_VoucherDate.Value = .VoucherDate
+            txtReferenceNo.Text = CType(XE, DRADEREL.Voucher).Reference
+            meNarration.Text = .Narration
+            chkOptional.Checked = .IsOptional
+            For Each AA As AccountingAllocation In .LIST_ACCOUNTINGALLOCATIONS
+                If AA.IsDeemedPositive Then cboExpenseLedger.SelectedValue = AA.LedgerID Else cboAgentName.SelectedValue = AA.LedgerID
+            Next
+        End With
+        _FillActive = True
+        FillDataAsPerAgent()
+        Dim agent As AccountingAllocation = XE.LIST_ACCOUNTINGALLOCATIONS.OfType(Of AccountingAllocation)().FirstOrDefault(Function(a) Not a.IsDeemedPositive)
+        If agent Is Nothing Then Exit Sub
+        For Each BA As BillAllocation In agent.List_BillAllocations
+            For r As Integer = EROW.StartRow To grd.RowCount
+                If grd(r, ECOL.RefNo).Text = BA.Name Then grd(r, ECOL.AmtToPay).Text = BA.Amount.ToString("0.00")
+            Next
+        Next
     End Sub
 #End Region
 
@@ -459,7 +494,10 @@ Public Class frmCommissionJournal
 #Region " LoadVoucher "
     Protected Overrides Sub LoadVoucher(ByVal VouchNo As Integer)
 
-        Dim CommissionJournal As CommissionJournal = GetObject("Commission Journal")
+        Dim CommissionJournal As CommissionJournal = If(VouchNo = 0, GetObject("Commission Journal"), TryCast(DRADEREL.Voucher.GetVoucher(VouchNo), CommissionJournal))
+        If CommissionJournal Is Nothing Then Exit Sub
+        MyBase.LoadVoucher(CommissionJournal.ID)
+        MyBase.IVoucher = CommissionJournal
 
         ' Columns are built before FillData so rows have somewhere to go.
         GridLoad()
@@ -502,16 +540,52 @@ Public Class frmCommissionJournal
 
         ' Get Voucher So far.
         Dim voucher As CommissionJournal = MyBase.IVoucher
+        GetVoucherObject(voucher)
 
         ' Start Saving
         MyBase.IStartSavingVoucher()
-        voucher.Save()
+        Try
+            voucher.Save()
+        Catch ex As ApplicationException
+            ShowErrorMsgBox(ex.Message)
+            Exit Sub
+        End Try
 
         Common.Log("Receipt", "Added", True)
 
         MyBase.ISavedVoucher(voucher.ID)
         Common.ISavedVoucherHelper(ENUM_VOUCHER_TYPES.CommissionJournal, voucher.VoucherNumber)
+        OnMasterSave(New MasterSaveEventArgs With {.VouchersID = voucher.ID, .Success = True})
 
+    End Sub
+
+    ''' <summary>
+    ''' Puts the screen into the journal: its header, the expense ledger debited and the agent
+    ''' credited with the commission entered against the agent's sales vouchers (Amount to pay),
+    ''' one bill allocation of the agent's line per sales voucher, named by its number.
+    ''' </summary>
+    Private Sub GetVoucherObject(ByVal voucher As CommissionJournal)
+        grd.SaveCurrentCellInfo()
+        With voucher
+            .VoucherTypeID = VoucherTypeID
+            .VoucherNumber = txtVoucherNo.Text
+            .VoucherDate = DTP_VoucherDate.Value
+            CType(voucher, DRADEREL.Voucher).Reference = txtReferenceNo.Text
+            .Narration = meNarration.Text
+            .IsOptional = chkOptional.Checked
+            .LIST_ACCOUNTINGALLOCATIONS.Clear()
+            Dim agent As New AccountingAllocation With {.LedgerID = CInt(cboAgentName.SelectedValue), .LedgerName = cboAgentName.Text, .IsDeemedPositive = False}
+            For r As Integer = EROW.StartRow To grd.RowCount
+                Dim amount As Decimal
+                If Decimal.TryParse(grd(r, ECOL.AmtToPay).Text, amount) AndAlso amount <> 0 Then
+                    agent.List_BillAllocations.Add(New BillAllocation With {.Name = grd(r, ECOL.RefNo).Text, .Amount = amount, .BillDate = DTP_VoucherDate.Value})
+                    agent.Amount += amount
+                End If
+            Next
+            .CommissionBookedAmount = agent.Amount
+            .LIST_ACCOUNTINGALLOCATIONS.Add(New AccountingAllocation With {.LedgerID = CInt(cboExpenseLedger.SelectedValue), .LedgerName = cboExpenseLedger.Text, .Amount = agent.Amount, .IsDeemedPositive = True})
+            .LIST_ACCOUNTINGALLOCATIONS.Add(agent)
+        End With
     End Sub
 #End Region
 
@@ -724,6 +798,13 @@ Public Class frmCommissionJournal
         EnterTabHandler(e)
     End Sub
 #End Region
+
+    ''' <summary>Another agent chosen: the grid lists that agent's sales vouchers and the label its balance.</summary>
+    Private Sub cboAgentName_SelectedValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If Not _FillActive Then Exit Sub
+        OnSelectedValueChanged(cboAgentName, e)
+        FillDataAsPerAgent()
+    End Sub
 
 #Region " cboAgentName_Validating "
     Private Sub cboAgentName_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cboAgentName.Validating

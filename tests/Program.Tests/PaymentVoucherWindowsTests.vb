@@ -1,0 +1,76 @@
+Imports System.Data
+Imports BELMEVEL
+Imports BELMEVEL.UI
+
+''' <summary>The commission journal, quick payments and additional cost of purchase windows (012), opened from the vouchers gallery (Alt+T).</summary>
+<Collection("Company")>
+Public Class PaymentVoucherWindowsTests
+    Private ReadOnly db As CompanyDatabaseFixture
+
+    Public Sub New(ByVal fixture As CompanyDatabaseFixture)
+        db = fixture
+    End Sub
+
+    ''' <summary>Runs test with the company open in the main window; a modal dialog is closed at once.</summary>
+    Private Sub WithMain(ByVal test As Action(Of MDIMain))
+        Dim companies As New BELMEVEL.CompanyCollection
+        companies.OpenCompany("HomeCo", True)
+        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
+        Dim main As MDIMain = MDIMain.DefInstance
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim d As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
+                               If d IsNot Nothing Then d.Close()
+                           End Sub
+        Try
+            t.Start()
+            main.Show()
+            Application.DoEvents()
+            test(main)
+        Finally
+            t.Dispose()
+            main.Hide()
+            main.Dispose()
+            Singleton.BELMEVELInstance = Nothing
+            companies.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>The lines of the vouchers matching where: kind, ledger, amount, Dr (True) / Cr.</summary>
+    Private Function AccountingLines(ByVal where As String) As String()
+        Return db.Query("HomeCo", "SELECT v.EntityType, l.Name, a.Amount, a.DeemedPositive FROM Vouchers v INNER JOIN AccountingAllocations a ON a.VouchersID = v.VouchersID INNER JOIN LEDGER l ON l.ID = a.LedgerID WHERE " & where & " ORDER BY a.AccountingAllocationsID").Rows.Cast(Of DataRow)().Select(Function(r) String.Format("{0} {1} {2:0.00} {3}", r(0), r(1), CDec(r(2)), CBool(r(3)))).ToArray()
+    End Function
+
+    Private Shared Function Grid(ByVal f As Form) As GridExtensions.DataEntryGrid
+        Return CType(f.Controls.Find("grd", True).Single(), GridExtensions.DataEntryGrid)
+    End Function
+
+    ''' <summary>The grid's row whose column col reads text.</summary>
+    Private Shared Function RowOf(ByVal f As Form, ByVal col As Integer, ByVal text As String) As Integer
+        Dim g As GridExtensions.DataEntryGrid = Grid(f)
+        Return Enumerable.Range(1, g.RowCount).Single(Function(r) g(r, col).Text = text)
+    End Function
+
+    <Fact>
+    Public Sub ACommissionJournalBooksTheAgentsCommissionOnASalesVoucherAndReopens()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Agent Ravi', 160)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Commission Paid', 280)",
+                   "INSERT INTO Vouchers (VoucherTypesID, VoucherDate, PartyName, VoucherNumber, Amount) VALUES (5, '2027-06-02', 'Buyer Co', 'S-901', 1000)")
+        WithMain(Sub(main)
+                     Dim f As Form = OtherVoucherWindowsTests.OpenFromGallery(main, "Commission Journal")
+                     CType(Field(f, "cboAgentName"), ComboBox).Text = "Agent Ravi"
+                     CType(Field(f, "cboExpenseLedger"), ComboBox).Text = "Commission Paid"
+                     f.Controls.Find("txtReferenceNo", True).Single().Text = "COM-3"
+                     Dim row As Integer = RowOf(f, 5, "S-901")
+                     OtherVoucherWindowsTests.Enter(f, "grd", row, 7, "50")
+                     CType(f.Controls.Find("btnSave", True).Single(), Button).PerformClick()
+
+                     Assert.Equal(New String() {"CommissionJournal Commission Paid 50.00 True", "CommissionJournal Agent Ravi 50.00 False"}, AccountingLines("v.Reference = 'COM-3'"))
+                     Dim id As Integer = CInt(db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Reference = 'COM-3'").Rows(0)(0))
+                     Using reopened As New BELMEVEL.Transaction.frmCommissionJournal(id)
+                         reopened.Show()
+                         Assert.Equal("Agent Ravi Commission Paid", reopened.Controls.Find("cboAgentName", True).Single().Text & " " & reopened.Controls.Find("cboExpenseLedger", True).Single().Text)
+                         Assert.Equal("50.00", Grid(reopened)(RowOf(reopened, 5, "S-901"), 7).Text)
+                     End Using
+                 End Sub)
+    End Sub
+End Class
