@@ -73,4 +73,31 @@ Public Class PaymentVoucherWindowsTests
                      End Using
                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub AQuickPaymentPaysThePartysPurchaseBillFromABankAndReopens()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Steel Supplier', 160)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('City Bank', 220)",
+                   "INSERT INTO Vouchers (VoucherTypesID, VoucherDate, PartyName, PartyLedgerID, VoucherNumber, Amount) SELECT 6, '2027-06-02', 'Steel Supplier', ID, 'P-77', 800 FROM LEDGER WHERE Name = 'Steel Supplier'")
+        WithMain(Sub(main)
+                     Dim f As Form = OtherVoucherWindowsTests.OpenFromGallery(main, "Quick Payments")
+                     CType(Field(f, "cboPaymentAccount"), ComboBox).Text = "City Bank"
+                     CType(Field(f, "cboPartyAccount"), ComboBox).Text = "Steel Supplier"
+                     Dim row As Integer = RowOf(f, 5, "P-77")
+                     Assert.Equal("800.00", CDec(Grid(f)(row, 6).Text).ToString("0.00"))
+                     f.Controls.Find("meNarration", True).Single().Text = "Part of P-77"
+                     OtherVoucherWindowsTests.Enter(f, "grd", row, 7, "300")
+                     CType(f.Controls.Find("btnSave", True).Single(), Button).PerformClick()
+
+                     Assert.Equal(New String() {"Payment Steel Supplier 300.00 True", "Payment City Bank 300.00 False"}, AccountingLines("v.Narration = 'Part of P-77'"))
+                     Dim id As Integer = CInt(db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Narration = 'Part of P-77'").Rows(0)(0))
+                     Using reopened As New BELMEVEL.Transaction.frmQuickPayments("frmQuickPayments") With {.VouchersID = id}
+                         reopened.Show()
+                         Assert.Equal("City Bank Steel Supplier", reopened.Controls.Find("cboPaymentAccount", True).Single().Text & " " & reopened.Controls.Find("cboPartyAccount", True).Single().Text)
+                         Assert.Equal("300.00", Grid(reopened)(RowOf(reopened, 5, "P-77"), 7).Text)
+                     End Using
+                     ' A new payment sees what is still due on the bill.
+                     CType(Field(f, "cboPartyAccount"), ComboBox).Text = "Steel Supplier"
+                     Assert.Equal("500.00", CDec(Grid(f)(RowOf(f, 5, "P-77"), 6).Text).ToString("0.00"))
+                 End Sub)
+    End Sub
 End Class
