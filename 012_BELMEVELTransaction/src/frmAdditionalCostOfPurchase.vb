@@ -86,6 +86,7 @@ Public Class frmAdditionalCostOfPurchase
     ''' <summary>The cost grid: a particulars column and an amount column; the narration follows it.</summary>
     Private Sub ConfigureGridCostGridColumn(ByVal grid As GridExtensions.DataEntryGrid, ByVal narration As Control)
         grid.ColCount = 2
+        grid.RowCount = 1
         grid.SetText(0, 1, "Particulars")
         grid.SetText(0, 2, "Amount")
         narration.TabIndex = grid.TabIndex + 1
@@ -116,6 +117,7 @@ Public Class frmAdditionalCostOfPurchase
 
         ' Handed back unchanged by GetWindowID.
         Me.sWID = WindowID
+        VoucherTypeID = CInt(gVoucherType)
 
     End Sub
 
@@ -147,9 +149,11 @@ Public Class frmAdditionalCostOfPurchase
 
 
             Me.RefreshForm()
+            Me.dtPaymentDate.Value = Me.StartDateTime
             ' False keeps the grid as it is; only other callers reset it and restore default
             ' column widths.
             Me.FillData(False)
+            If VouchersID > 0 Then Me.LoadVoucher(VouchersID)
             ' Called directly because no Handles clause wires this handler. Sender and e are
             ' Nothing here, so the handler must never read them.
             Me.cboCurrency_SelectedValueChanged(Nothing, Nothing)
@@ -188,6 +192,8 @@ Public Class frmAdditionalCostOfPurchase
         Try
             Dim sEve As String = "frmQuickPayments.FillPaymentAccount"
             Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+            ' The cash and bank ledgers (under Cash-in-hand, Bank Accounts or Bank OD A/c) the cost is paid from.
+            Me.cboPaymentAccount.Fill(New BELMEVEL.DBMisc().GetDataTableSQL("SELECT ID, Name FROM LEDGER WHERE ParentID IN (@p0, @p1, @p2) ORDER BY Name", CInt(Global.BELMEVEL.Group.ePositonIndex.Cashinhand), CInt(Global.BELMEVEL.Group.ePositonIndex.BankSubs), CInt(Global.BELMEVEL.Group.ePositonIndex.BankODAccount)), "Name", "")
 
             Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
 
@@ -201,6 +207,7 @@ Public Class frmAdditionalCostOfPurchase
         Try
             Dim sEve As String = "frmQuickPayments.FillPartyAccount"
             Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
+            Me.cboPartyAccount.Fill(CostLedgers, "Name", "")
 
             Log.Log("<< Exit : " + sEve, ELoglevel.LDEBUG)
 
@@ -461,7 +468,7 @@ Public Class frmAdditionalCostOfPurchase
             ' A True result sets the CANCEL state and closes the form; a False result leaves it
             ' open for correction.
             If Me.isvalidcntrls() = True Then
-
+                If Not SaveVoucher() Then Exit Sub
 
                 Log.Log("There are no blank rows to save.", ELoglevel.LDEBUG)
                 ChangeState(belmevel_Transaction_Enumerations.ENUM_STATE.CANCEL)
@@ -486,6 +493,49 @@ Public Class frmAdditionalCostOfPurchase
         End Try
         Log.Log(">>EXIT Save 1", ELoglevel.LDEBUG)
     End Sub
+
+    ''' <summary>The ledgers (ID, Name): the party's list and the costs typed in the grid by name.</summary>
+    Private ReadOnly Property CostLedgers() As DataTable
+        Get
+            Return New BELMEVEL.DBMisc().GetDataTableSQL("SELECT ID, Name FROM LEDGER ORDER BY Name")
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Saves the costs as a payment of the screen's voucher type: each grid row's ledger debited
+    ''' with its amount, the payment account credited with their total, the party named on it.
+    ''' False (with the reason shown) when a row names no ledger or nothing is paid.
+    ''' </summary>
+    Private Function SaveVoucher() As Boolean
+        grd.SaveCurrentCellInfo()
+        Dim ledgers As DataTable = CostLedgers
+        voucher = New DRADEREL.Payment With {.VoucherTypeID = VoucherTypeID, .VoucherNumber = txtVoucherNo.Text, .VoucherDate = dtPaymentDate.Value, .Narration = meNarration.Text, .IsOptional = chkOptional.Checked}
+        If cboPartyAccount.SelectedValue IsNot Nothing AndAlso Not IsDBNull(cboPartyAccount.SelectedValue) Then
+            voucher.PartyLedgerID = CInt(cboPartyAccount.SelectedValue)
+            voucher.PartyName = cboPartyAccount.Text
+        End If
+        Dim total As Decimal
+        For r As Integer = 1 To grd.RowCount
+            Dim amount As Decimal
+            If grd(r, 1).Text.Trim() = String.Empty OrElse Not Decimal.TryParse(grd(r, 2).Text, amount) Then Continue For
+            Dim found As DataRow() = ledgers.Select("Name = '" & grd(r, 1).Text.Trim().Replace("'", "''") & "'")
+            If found.Length = 0 Then
+                ShowErrorMsgBox("No ledger of that name: " & grd(r, 1).Text)
+                Return False
+            End If
+            voucher.LIST_ACCOUNTINGALLOCATIONS.Add(New AccountingAllocation With {.LedgerID = CInt(found(0)("ID")), .LedgerName = CStr(found(0)("Name")), .Amount = amount, .IsDeemedPositive = True})
+            total += amount
+        Next
+        voucher.LIST_ACCOUNTINGALLOCATIONS.Add(New AccountingAllocation With {.LedgerID = CInt(If(cboPaymentAccount.SelectedValue, 0)), .LedgerName = cboPaymentAccount.Text, .Amount = total, .IsDeemedPositive = False})
+        Try
+            voucher.Save()
+        Catch ex As ApplicationException
+            ShowErrorMsgBox(ex.Message)
+            Return False
+        End Try
+        OnMasterSave(New MasterSaveEventArgs With {.VouchersID = voucher.ID, .Success = True})
+        Return True
+    End Function
 
     Private Sub SavePurchaseVoucher(ByVal v As IGeneralVoucher, ByVal EnteredAmount As Decimal, ByVal bIsCompleted As Boolean, ByVal VouchersID As Integer)
         Try
@@ -539,8 +589,15 @@ Public Class frmAdditionalCostOfPurchase
     Private Sub grd_DrawCell(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.Grid.GridDrawCellEventArgs)
     End Sub
 
+    ''' <summary>A cost's ledger must exist; a cost entered on the last row opens the next.</summary>
     Private Sub grd_ValidateCell(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, _
-           ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean)
+           ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean) Handles grd.ValidateCell
+        If colIndex = 1 AndAlso value.Trim() <> String.Empty AndAlso CostLedgers.Select("Name = '" & value.Trim().Replace("'", "''") & "'").Length = 0 Then
+            grd.Notify(Text, "No ledger of that name.", rowIndex, colIndex)
+            Cancel = True
+        ElseIf rowIndex >= grd.RowCount AndAlso value.Trim() <> String.Empty Then
+            grd.RowCount = rowIndex + 1
+        End If
     End Sub
 
     Private Sub grd_ValidateCellOnLostFocus(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, _
@@ -859,7 +916,7 @@ Public Class frmAdditionalCostOfPurchase
             Else
 
                 ' IsFromLoadVoucher keeps its default of False here.
-                Me.FillData1(VouchersID)
+                Me.FillData1(VouchNo)
             End If
 
 
@@ -880,6 +937,26 @@ Public Class frmAdditionalCostOfPurchase
             If IsFromLoadVoucher Then
 
             End If
+            ' The saved payment: its header, the account it was paid from (its credit line), the
+            ' party and the costs (its debit lines) in the grid.
+            MyBase.LoadVoucher(iVouchersID)
+            voucher = CType(DRADEREL.Voucher.GetVoucher(iVouchersID), DRADEREL.GeneralVoucher)
+            Document = voucher
+            txtVoucherNo.Text = voucher.VoucherNumber
+            dtPaymentDate.Value = voucher.VoucherDate
+            meNarration.Text = voucher.Narration
+            chkOptional.Checked = voucher.IsOptional
+            If voucher.PartyLedgerID <> 0 Then cboPartyAccount.SelectedValue = voucher.PartyLedgerID
+            Dim costs As List(Of AccountingAllocation) = voucher.AccountingAllocations.Where(Function(a) a.IsDeemedPositive).ToList()
+            Dim ledgers As DataTable = CostLedgers
+            grd.RowCount = costs.Count + 1
+            For r As Integer = 1 To grd.RowCount
+                grd(r, 1).Text = If(r <= costs.Count, CStr(ledgers.Select("ID = " & costs(r - 1).LedgerID)(0)("Name")), String.Empty)
+                grd(r, 2).Text = If(r <= costs.Count, costs(r - 1).Amount.ToString("0.00"), String.Empty)
+            Next
+            For Each AA As AccountingAllocation In voucher.AccountingAllocations.Where(Function(a) Not a.IsDeemedPositive)
+                cboPaymentAccount.SelectedValue = AA.LedgerID
+            Next
 
         Catch ex As Exception
             DAL.ERR_HANDLER.WriteError(ex)

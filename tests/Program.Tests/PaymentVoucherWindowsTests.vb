@@ -100,4 +100,29 @@ Public Class PaymentVoucherWindowsTests
                      Assert.Equal("500.00", CDec(Grid(f)(RowOf(f, 5, "P-77"), 6).Text).ToString("0.00"))
                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub AnAdditionalCostOfPurchaseIsPaidToItsLedgersAndReopens()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Freight Inward', 260)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Loading Charges', 260)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Cash Box', 210)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Carrier Ltd', 160)")
+        WithMain(Sub(main)
+                     Dim f As Form = OtherVoucherWindowsTests.OpenFromGallery(main, "Additional Cost of Purchase")
+                     CType(Field(f, "cboPaymentAccount"), ComboBox).Text = "Cash Box"
+                     CType(Field(f, "cboPartyAccount"), ComboBox).Text = "Carrier Ltd"
+                     f.Controls.Find("meNarration", True).Single().Text = "Costs of lot 4"
+                     OtherVoucherWindowsTests.Enter(f, "grd", 1, 1, "Freight Inward")
+                     OtherVoucherWindowsTests.Enter(f, "grd", 1, 2, "120")
+                     OtherVoucherWindowsTests.Enter(f, "grd", 2, 1, "Loading Charges")
+                     OtherVoucherWindowsTests.Enter(f, "grd", 2, 2, "30")
+                     CType(f.Controls.Find("btnSave", True).Single(), Button).PerformClick()
+
+                     Assert.Equal(New String() {"Payment Freight Inward 120.00 True", "Payment Loading Charges 30.00 True", "Payment Cash Box 150.00 False"}, AccountingLines("v.Narration = 'Costs of lot 4'"))
+                     Dim id As Integer = CInt(db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Narration = 'Costs of lot 4'").Rows(0)(0))
+                     Assert.Equal("Carrier Ltd", CStr(db.Query("HomeCo", "SELECT PartyName FROM Vouchers WHERE VouchersID = " & id).Rows(0)(0)))
+                     Using reopened As New BELMEVEL.Transaction.frmAdditionalCostOfPurchase("frmAdditionalCostOfPurchase") With {.VouchersID = id}
+                         reopened.Show()
+                         Assert.Equal("Cash Box", reopened.Controls.Find("cboPaymentAccount", True).Single().Text)
+                         Assert.Equal(New String() {"Freight Inward|120.00", "Loading Charges|30.00"}, OtherVoucherWindowsTests.Rows(reopened, "grd", 1, 1, 2))
+                     End Using
+                 End Sub)
+    End Sub
 End Class
