@@ -72,8 +72,8 @@ Public Class frmEditVouchers
         DrillDownVouchers(dr)
     End Sub
     Private Sub DrillDownVouchers(ByVal dr As DataRow)
-        ' Each drill-down builds a new frmVouchers for the given row and opens it in its own tab.
-        Dim fr As New Transaction.frmVouchers(dr)
+        ' Each drill-down builds a new voucher screen of the row's kind and opens it in its own tab.
+        Dim fr As Form = Transaction.frmVouchers.ForRow(dr)
         OpenNewMDIChildInsideTab(fr)
     End Sub
 #End Region

@@ -998,7 +998,7 @@ Partial Public Class frmPOS
         cbo_Godown.DataSource = New DBMisc().GetDataTableSQL("SELECT ID, Name FROM tblGodown ORDER BY Name")
         lblVchName.Text = Text
         GridLoad1()
-        LoadVoucher(0)
+        LoadVoucher(VouchersID)
         isLoading = False
 
     End Sub

@@ -8,4 +8,19 @@ Public Class frmVouchers
     Public Sub New(ByVal dr As DataRow)
         MyBase.New(CInt(dr("VouchersID")), False, False)
     End Sub
+
+    ''' <summary>
+    ''' The screen a voucher of the row is entered in, by its kind (EntityType): POS bills, stock,
+    ''' physical stock and manufacturing journals open in their own windows, the others here.
+    ''' </summary>
+    Public Shared Function ForRow(ByVal dr As DataRow) As Form
+        Dim id As Integer = CInt(dr("VouchersID"))
+        Select Case If(dr.Table.Columns.Contains("EntityType"), Convert.ToString(dr("EntityType")), String.Empty)
+            Case GetType(DRADEREL.POSInvoice).Name : Return New frmPOS(String.Empty, CInt(dr("VoucherTypesID"))) With {.VouchersID = id}
+            Case GetType(DRADEREL.StockJournal).Name : Return New frmStockJournal(id)
+            Case GetType(DRADEREL.PhysicalStock).Name : Return New frmPhysicalStock(id)
+            Case GetType(DRADEREL.ManufacturingJournal).Name : Return New frmManufacturingJournal(id)
+        End Select
+        Return New frmVouchers(dr)
+    End Function
 End Class

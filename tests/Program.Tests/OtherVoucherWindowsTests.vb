@@ -242,4 +242,18 @@ Public Class OtherVoucherWindowsTests
                      Assert.Equal(New String() {"frmStockJournal", "frmPhysicalStock", "frmManufacturingJournal", "frmVoucher", "frmPOS", "frmPhysicalStockWorksheet", "frmProcessJournal", "frmManufacturingProcessOrder", "frmCommissionJournal", "frmExcisePymtRcptNew", "frmQuickPayments", "frmAdditionalCostOfPurchase", "frmRecurr"}, opened.ToArray())
                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub AVoucherDrilledDownFromTheVoucherListOpensInTheWindowOfItsKind()
+        db.Execute("HomeCo", "INSERT INTO Vouchers (VoucherTypesID, VoucherDate, EntityType, Reference) VALUES (23, '2027-06-11', 'StockJournal', 'DRILL-SJ')")
+        Dim id As Integer = CInt(db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Reference = 'DRILL-SJ'").Rows(0)(0))
+        WithMain(Sub(main)
+                     Dim vouchers As Form = OpenFromGallery(main, "frmEditVouchers")
+                     Dim rows As DataTable = CType(CType(vouchers.Controls.Find("grd", True).Single(), DataGridView).DataSource, DataTable)
+                     CType(Field(vouchers, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView).FocusedRowHandle = rows.Rows.IndexOf(rows.Select("VouchersID = " & id).Single())
+                     GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(vouchers.Controls.Find("grd", True).Single(), New Object() {EventArgs.Empty})
+                     Dim opened As Form = main.MdiChildren.Last(Function(f) f.GetType().Name = "frmStockJournal")
+                     Assert.Equal("DRILL-SJ", opened.Controls.Find("txt_ReferenceNo", True).Single().Text)
+                 End Sub)
+    End Sub
 End Class
