@@ -316,7 +316,7 @@ Public Class frmCommissionJournal
             FillCurrencyCombo()
             FillDataAsPerAgent()
             AddHandler cboAgentName.SelectedValueChanged, AddressOf cboAgentName_SelectedValueChanged
-            If VouchersID > 0 Then LoadVoucher(VouchersID)
+            LoadVoucher(VouchersID)
 
             _IsFirstTime = False
 

@@ -66,6 +66,7 @@ Public Class PaymentVoucherWindowsTests
 
                      Assert.Equal(New String() {"CommissionJournal Commission Paid 50.00 True", "CommissionJournal Agent Ravi 50.00 False"}, AccountingLines("v.Reference = 'COM-3'"))
                      Dim id As Integer = CInt(db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Reference = 'COM-3'").Rows(0)(0))
+                     Assert.True(IsNumeric(db.Query("HomeCo", "SELECT VoucherNumber FROM Vouchers WHERE Reference = 'COM-3'").Rows(0)(0)))
                      Using reopened As New BELMEVEL.Transaction.frmCommissionJournal(id)
                          reopened.Show()
                          Assert.Equal("Agent Ravi Commission Paid", reopened.Controls.Find("cboAgentName", True).Single().Text & " " & reopened.Controls.Find("cboExpenseLedger", True).Single().Text)
