@@ -304,11 +304,11 @@ Public Class frmVoucherBase
     ''' keeps its id in VouchersID and links the given allocation to it. False when nothing was written.
     ''' </summary>
     Protected Function InsertVoucherMaster(ByVal iVoucherTypeID As Integer, ByVal dVoucherDate As Date, ByVal iAccountingAllocationID As Integer, Optional ByVal iPartyLedgerID As Integer = 0, Optional ByVal sVoucherNo As String = Nothing, Optional ByVal Narration As String = Nothing, Optional ByVal TransactionAmount As Decimal = 0) As Boolean
-        Dim id As Object = ExecuteScalarInTrans("INSERT INTO Vouchers (VoucherTypesID, VoucherDate, VoucherNo, Narration, Amount) VALUES (@p0, @p1, @p2, @p3, @p4); SELECT SCOPE_IDENTITY()", _
+        Dim id As Object = ExecuteScalarInTrans("INSERT INTO Vouchers (VoucherTypesID, VoucherDate, VoucherNumber, Narration, Amount) VALUES (@p0, @p1, @p2, @p3, @p4); SELECT SCOPE_IDENTITY()", _
             iVoucherTypeID, dVoucherDate, sVoucherNo, Narration, TransactionAmount)
         If id Is Nothing OrElse IsDBNull(id) Then Return False
         VouchersID = CInt(id)
-        ExecuteScalarInTrans("UPDATE AccountingAllocations SET VouchersID = @p0 WHERE ID = @p1", VouchersID, iAccountingAllocationID)
+        ExecuteScalarInTrans("UPDATE AccountingAllocations SET VouchersID = @p0 WHERE AccountingAllocationsID = @p1", VouchersID, iAccountingAllocationID)
         Return True
     End Function
 

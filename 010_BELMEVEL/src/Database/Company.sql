@@ -1767,3 +1767,22 @@ GO
 INSERT INTO [Period] (Per_PeriodName) VALUES ('Days'), ('Months'), ('Weeks'), ('Years')
 GO
 GO
+
+-- w15b (012 the other voucher windows, continued: the excise payment's save through frmVoucherBase):
+-- an accounting line written on its own (InsertAccountingAllocations) keeps the line it offsets
+-- (ParentID), its narration, accrual date and instrument; the debit/credit pairs of the entry
+-- (InsertVoucherDebitCreditDetails) and the excise position of its lines (frmExcisePymtRcptNew).
+ALTER TABLE AccountingAllocations ADD ParentID int NULL
+GO
+ALTER TABLE AccountingAllocations ADD Narration nvarchar(4000) NULL
+GO
+ALTER TABLE AccountingAllocations ADD AccrualDate datetime NULL
+GO
+ALTER TABLE AccountingAllocations ADD InstrumentNo nvarchar(50) NULL
+GO
+ALTER TABLE AccountingAllocations ADD InstrumentDate datetime NULL
+GO
+CREATE TABLE VoucherDebitCreditDetails (VoucherDebitCreditDetailsID int IDENTITY(1,1) NOT NULL PRIMARY KEY, VoucherTypeID int NULL, DebitLedgerID int NULL, CreditLedgerID int NULL, Amount decimal(18,4) NULL, AccountingAllocationID int NULL, ParentAccountingAllocationID int NULL)
+GO
+CREATE TABLE tTransactionsExcisePosition (tTransactionsExcisePositionID int IDENTITY(1,1) NOT NULL PRIMARY KEY, AccountingAllocationID int NULL, OtherAccountingAllocationID int NULL)
+GO
