@@ -472,7 +472,21 @@ Public Class frmVoucher
         LoadVoucher(0)
     End Sub
 
+    ''' <summary>
+    ''' The bills a bill-wise ledger's line (LEDGER.IsBillwiseOn) goes to, entered in the bill-wise
+    ''' details dialog; the line keeps them. False when the ledger is not bill-wise or the dialog was left.
+    ''' </summary>
     Private Function DisplayBillwiseForm(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal AA As AccountingAllocation) As Boolean
+        Dim billwise As Object = New Global.BELMEVEL.DBMisc().ExecuteQueryReturnField("SELECT IsBillwiseOn FROM LEDGER WHERE ID = @p0", AA.LedgerID)
+        If billwise Is Nothing OrElse IsDBNull(billwise) OrElse Not CBool(billwise) Then Return False
+        Document.VoucherDate = DTP_VoucherDate.Value.Date
+        Document.VoucherNumber = txtVoucherNo.Text
+        Using bills As IBillWise = ChildWindowFactory.GetBillWiseDetailsWindow()
+            bills.Parameters = New ParamBillwiseDetails With {.AA = AA, .Voucher = Document, .dAmountToAllocate = AA.Amount, .bIsCredit = Not AA.IsDeemedPositive}
+            If bills.ShowDialog() <> DialogResult.OK Then Return False
+        End Using
+        ExtraData(rowIndex)("BA") = AA.List_BillAllocations
+        Return True
     End Function
 
     Private Function DisplayBillwiseFormForForexClass(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal AA As AccountingAllocation) As Boolean
@@ -628,6 +642,11 @@ Public Class frmVoucher
         If GetProperty(rowIndex, "IA") IsNot Nothing Then
             For Each IA As InventoryAllocation In CType(GetProperty(rowIndex, "IA"), InventoryAllocations).ToList()
                 AA.List_InventoryAllocations.Add(IA)
+            Next
+        End If
+        If GetProperty(rowIndex, "BA") IsNot Nothing Then
+            For Each BA As IBillAllocation In CType(GetProperty(rowIndex, "BA"), IEnumerable).Cast(Of IBillAllocation)().ToList()
+                AA.List_BillAllocations.Add(BA)
             Next
         End If
         AA.IsDeemedPositive = grd(rowIndex, eCol.DrCr).Text = "Dr"
@@ -954,6 +973,7 @@ Public Class frmVoucher
             grd(grd.RowCount, eCol.Particulars).Text = CheckNullString(New Global.BELMEVEL.DBMisc().ExecuteQueryReturnField("SELECT Name FROM LEDGER WHERE ID = @p0", AA.LedgerID))
             ExtraData(grd.RowCount) = New Hashtable From {{"LedgerID", AA.LedgerID}}
             If AA.List_InventoryAllocations.Count > 0 Then ExtraData(grd.RowCount)("IA") = AA.List_InventoryAllocations
+            If AA.List_BillAllocations.Count > 0 Then ExtraData(grd.RowCount)("BA") = AA.List_BillAllocations
             grd.SetText(grd.RowCount, If(AA.IsDeemedPositive, eCol.DebitAmt, eCol.CreditAmt), AA.Amount.ToString("0.##"))
         Next
         DTP_VoucherDate.Value = v.VoucherDate
@@ -1011,7 +1031,9 @@ Public Class frmVoucher
 
     Private Function PostProcessingOld(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal ledgerID As Integer, ByVal EnteredAmount As Decimal) As Boolean
     End Function
+    ''' <summary>The sub-entries of a line once its amount is entered: its bills (DisplayBillwiseForm).</summary>
     Private Function PostProcessing(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal AA As AccountingAllocation) As Boolean
+        Return DisplayBillwiseForm(rowIndex, colIndex, AA)
     End Function
 
     ''' <summary>Shows the print preview of the voucher on screen once it is saved.</summary>
@@ -1193,6 +1215,7 @@ Public Class frmVoucher
             Case eCol.DebitAmt, eCol.CreditAmt
                 If sValue <> String.Empty AndAlso Not IsNumeric(sValue) Then Return False
                 grd.SetText(rowIndex, colIndex, sValue)
+                If sValue <> String.Empty AndAlso GetProperty(rowIndex, "LedgerID") IsNot Nothing Then PostProcessing(rowIndex, colIndex, GetAccountingAllocationObject(rowIndex))
                 ShowDebitCreditTotal(rowIndex)
                 IfTotalsNotEqualThenAddNewRow(rowIndex, False)
         End Select

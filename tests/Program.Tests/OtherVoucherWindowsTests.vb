@@ -256,4 +256,39 @@ Public Class OtherVoucherWindowsTests
                      Assert.Equal("DRILL-SJ", opened.Controls.Find("txt_ReferenceNo", True).Single().Text)
                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ABillwiseLedgersLineTakesItsBillsFromTheBillwiseDialogAndKeepsThemWhenReopened()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name, ParentID, IsBillwiseOn) VALUES ('Bill Buyer', 200, 1)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Bill Cash', 210)")
+        Dim bills As String = "SELECT b.BillType, b.Name, b.Amount FROM BillAllocations b INNER JOIN Vouchers v ON v.VouchersID = b.VouchersID WHERE v.Narration = 'Bills received' ORDER BY b.Amount DESC"
+        WithMain(Sub(main)
+                     Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Receipt")
+                     voucher.Controls.Find("txt_Narration", True).Single().Text = "Bills received"
+                     VoucherEntryTests.Enter(voucher, 1, 3, "Bill Buyer")
+                     Dim shown As String = Nothing
+                     DialogAnswer = Sub(d)
+                                        Dim g As GridExtensions.DataEntryGrid = CType(d.Controls.Find("grd", True).Single(), GridExtensions.DataEntryGrid)
+                                        shown = g(1, 1).Text & " " & g(1, 3).Text
+                                        Assert.False(Enter(d, "grd", 1, 1, "Old Ref"))
+                                        Enter(d, "grd", 1, 1, "Agst Ref") : Enter(d, "grd", 1, 2, "INV-5") : Enter(d, "grd", 1, 3, "300")
+                                        Enter(d, "grd", 2, 1, "On Account") : Enter(d, "grd", 2, 3, "200")
+                                        CType(d.Controls.Find("btnAccept", True).Single(), Button).PerformClick()
+                                    End Sub
+                     VoucherEntryTests.Enter(voucher, 1, 9, "500")
+                     Assert.Equal("New Ref 500", shown)
+                     VoucherEntryTests.Enter(voucher, 2, 3, "Bill Cash")
+                     VoucherEntryTests.Enter(voucher, 2, 8, "500")
+                     Press(voucher, Keys.Control Or Keys.A)
+                     Dim saved As String() = db.Query("HomeCo", bills).Rows.Cast(Of DataRow)().Select(Function(r) String.Format("{0} {1} {2:0}", r(0), r(1), CDec(r(2)))).ToArray()
+                     Assert.Equal(New String() {"1 INV-5 300", "3  200"}, saved)
+
+                     ' Reopened and saved again, the line keeps its bills.
+                     Using reopened As New BELMEVEL.Transaction.frmVouchers(db.Query("HomeCo", "SELECT * FROM Vouchers WHERE Narration = 'Bills received'").Rows(0))
+                         reopened.MdiParent = main
+                         reopened.Show()
+                         Press(reopened, Keys.Control Or Keys.A)
+                     End Using
+                     Assert.Equal(saved, db.Query("HomeCo", bills).Rows.Cast(Of DataRow)().Select(Function(r) String.Format("{0} {1} {2:0}", r(0), r(1), CDec(r(2)))).ToArray())
+                 End Sub)
+    End Sub
 End Class
