@@ -492,7 +492,19 @@ Public Class frmVoucher
     Private Function DisplayBillwiseFormForForexClass(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal AA As AccountingAllocation) As Boolean
     End Function
 
+    ''' <summary>
+    ''' The cost centres a cost-centre ledger's line (LEDGER.IsCostCentresOn) goes to, entered in the
+    ''' cost allocation dialog; the line keeps them. False when the ledger has no cost centres or the dialog was left.
+    ''' </summary>
     Private Function DisplayCostAllocationForm(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal AA As AccountingAllocation) As Boolean
+        Dim costCentres As Object = New Global.BELMEVEL.DBMisc().ExecuteQueryReturnField("SELECT IsCostCentresOn FROM LEDGER WHERE ID = @p0", AA.LedgerID)
+        If costCentres Is Nothing OrElse IsDBNull(costCentres) OrElse Not CBool(costCentres) Then Return False
+        Using centres As ICostAllocation = ChildWindowFactory.GetCostAllocationWindow()
+            CType(centres, XtraBaseDialog).Parameters = New ParamCostAllocation With {.AA = AA, .Voucher = Document, .CostAllocationAmount = AA.Amount, .DrCrFlag = If(AA.IsDeemedPositive, "Dr", "Cr")}
+            If centres.ShowDialog() <> DialogResult.OK Then Return False
+        End Using
+        ExtraData(rowIndex)("CA") = AA.List_CategoryAllocations
+        Return True
     End Function
 
     Private Sub DisplayCurrencyForm(ByVal dRow As Integer, ByVal AA As AccountingAllocation)
@@ -647,6 +659,11 @@ Public Class frmVoucher
         If GetProperty(rowIndex, "BA") IsNot Nothing Then
             For Each BA As IBillAllocation In CType(GetProperty(rowIndex, "BA"), IEnumerable).Cast(Of IBillAllocation)().ToList()
                 AA.List_BillAllocations.Add(BA)
+            Next
+        End If
+        If GetProperty(rowIndex, "CA") IsNot Nothing Then
+            For Each CA As ICategoryAllocation In CType(GetProperty(rowIndex, "CA"), IEnumerable).Cast(Of ICategoryAllocation)().ToList()
+                AA.List_CategoryAllocations.Add(CA)
             Next
         End If
         AA.IsDeemedPositive = grd(rowIndex, eCol.DrCr).Text = "Dr"
@@ -974,6 +991,7 @@ Public Class frmVoucher
             ExtraData(grd.RowCount) = New Hashtable From {{"LedgerID", AA.LedgerID}}
             If AA.List_InventoryAllocations.Count > 0 Then ExtraData(grd.RowCount)("IA") = AA.List_InventoryAllocations
             If AA.List_BillAllocations.Count > 0 Then ExtraData(grd.RowCount)("BA") = AA.List_BillAllocations
+            If AA.List_CategoryAllocations.Count > 0 Then ExtraData(grd.RowCount)("CA") = AA.List_CategoryAllocations
             grd.SetText(grd.RowCount, If(AA.IsDeemedPositive, eCol.DebitAmt, eCol.CreditAmt), AA.Amount.ToString("0.##"))
         Next
         DTP_VoucherDate.Value = v.VoucherDate
@@ -1031,9 +1049,10 @@ Public Class frmVoucher
 
     Private Function PostProcessingOld(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal ledgerID As Integer, ByVal EnteredAmount As Decimal) As Boolean
     End Function
-    ''' <summary>The sub-entries of a line once its amount is entered: its bills (DisplayBillwiseForm).</summary>
+    ''' <summary>The sub-entries of a line once its amount is entered: its bills, then its cost centres.</summary>
     Private Function PostProcessing(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal AA As AccountingAllocation) As Boolean
-        Return DisplayBillwiseForm(rowIndex, colIndex, AA)
+        Dim bills As Boolean = DisplayBillwiseForm(rowIndex, colIndex, AA)
+        Return DisplayCostAllocationForm(rowIndex, colIndex, AA) OrElse bills
     End Function
 
     ''' <summary>Shows the print preview of the voucher on screen once it is saved.</summary>

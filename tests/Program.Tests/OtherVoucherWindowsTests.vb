@@ -291,4 +291,34 @@ Public Class OtherVoucherWindowsTests
                      Assert.Equal(saved, db.Query("HomeCo", bills).Rows.Cast(Of DataRow)().Select(Function(r) String.Format("{0} {1} {2:0}", r(0), r(1), CDec(r(2)))).ToArray())
                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ACostCentreLedgersLineTakesItsCostCentresFromTheCostAllocationDialogAndKeepsThemWhenReopened()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name, ParentID, IsCostCentresOn) VALUES ('Centre Rent', 280, 1)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Centre Cash', 210)", "INSERT INTO tblCostCentre (Name) VALUES ('Head Office'), ('Branch')")
+        Dim centres As String = "SELECT c.Name, c.Amount FROM CostCentreAllocation c INNER JOIN Vouchers v ON v.VouchersID = c.VouchersID WHERE v.Narration = 'Rent shared' ORDER BY c.Amount DESC"
+        WithMain(Sub(main)
+                     Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Payment")
+                     voucher.Controls.Find("txt_Narration", True).Single().Text = "Rent shared"
+                     VoucherEntryTests.Enter(voucher, 1, 3, "Centre Rent")
+                     DialogAnswer = Sub(d)
+                                        Assert.False(Enter(d, "grd", 1, 1, "Warehouse"))
+                                        Enter(d, "grd", 1, 1, "Head Office") : Enter(d, "grd", 1, 2, "600")
+                                        Enter(d, "grd", 2, 1, "Branch") : Enter(d, "grd", 2, 2, "300")
+                                        CType(d.Controls.Find("btnAccept", True).Single(), Button).PerformClick()
+                                    End Sub
+                     VoucherEntryTests.Enter(voucher, 1, 8, "900")
+                     VoucherEntryTests.Enter(voucher, 2, 3, "Centre Cash")
+                     VoucherEntryTests.Enter(voucher, 2, 9, "900")
+                     Press(voucher, Keys.Control Or Keys.A)
+                     Dim saved As String() = db.Query("HomeCo", centres).Rows.Cast(Of DataRow)().Select(Function(r) String.Format("{0} {1:0}", r(0), CDec(r(1)))).ToArray()
+                     Assert.Equal(New String() {"Head Office 600", "Branch 300"}, saved)
+
+                     Using reopened As New BELMEVEL.Transaction.frmVouchers(db.Query("HomeCo", "SELECT * FROM Vouchers WHERE Narration = 'Rent shared'").Rows(0))
+                         reopened.MdiParent = main
+                         reopened.Show()
+                         Press(reopened, Keys.Control Or Keys.A)
+                     End Using
+                     Assert.Equal(saved, db.Query("HomeCo", centres).Rows.Cast(Of DataRow)().Select(Function(r) String.Format("{0} {1:0}", r(0), CDec(r(1)))).ToArray())
+                 End Sub)
+    End Sub
 End Class
