@@ -62,7 +62,7 @@ Imports DRADEREL
 #Region "Fill Party Account Combo"
     ''' <summary>The parties whose purchase bills may be paid (every ledger a purchase voucher names as its party).</summary>
     Private Sub FillPartyAccount()
-        cboPartyAccount.Fill(New BELMEVEL.DBMisc().GetDataTableSQL("SELECT ID, Name FROM LEDGER WHERE ID IN (SELECT PartyLedgerID FROM Vouchers) ORDER BY Name"), "Name", "")
+        cboPartyAccount.Fill(New BELMEVEL.DBMisc().GetDataTableSQL("SELECT ID, Name FROM LEDGER WHERE ID IN (SELECT v.PartyLedgerID FROM Vouchers v INNER JOIN VoucherType t ON t.VoucherType_Id = v.VoucherTypesID WHERE t.TypeOfVoucher = @p0) ORDER BY Name", CInt(Global.BELMEVEL.Masters.General1.VouchTypeMaster.Purchase)), "Name", "")
     End Sub
 
 #End Region
