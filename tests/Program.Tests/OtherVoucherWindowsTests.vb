@@ -245,7 +245,7 @@ Public Class OtherVoucherWindowsTests
 
     <Fact>
     Public Sub AVoucherDrilledDownFromTheVoucherListOpensInTheWindowOfItsKind()
-        db.Execute("HomeCo", "INSERT INTO Vouchers (VoucherTypesID, VoucherDate, EntityType, Reference) VALUES (23, '2027-06-11', 'StockJournal', 'DRILL-SJ')")
+        db.Execute("HomeCo", "INSERT INTO Vouchers (VoucherTypesID, VoucherDate, EntityType, VoucherNumber, Reference) VALUES (23, '2027-06-11', 'StockJournal', 'SJ-D1', 'DRILL-SJ')")
         Dim id As Integer = CInt(db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Reference = 'DRILL-SJ'").Rows(0)(0))
         WithMain(Sub(main)
                      Dim vouchers As Form = OpenFromGallery(main, "frmEditVouchers")

@@ -54,7 +54,7 @@ Public Class PaymentVoucherWindowsTests
     <Fact>
     Public Sub ACommissionJournalBooksTheAgentsCommissionOnASalesVoucherAndReopens()
         db.Execute("HomeCo", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Agent Ravi', 160)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Commission Paid', 280)",
-                   "INSERT INTO Vouchers (VoucherTypesID, VoucherDate, PartyName, VoucherNumber, Amount) VALUES (5, '2027-06-02', 'Buyer Co', 'S-901', 1000)")
+                   "INSERT INTO Vouchers (VoucherTypesID, VoucherDate, EntityType, PartyName, VoucherNumber, Amount) VALUES (5, '2027-06-02', 'SalesVoucher', 'Buyer Co', 'S-901', 1000)")
         WithMain(Sub(main)
                      Dim f As Form = OtherVoucherWindowsTests.OpenFromGallery(main, "Commission Journal")
                      CType(Field(f, "cboAgentName"), ComboBox).Text = "Agent Ravi"
@@ -78,7 +78,7 @@ Public Class PaymentVoucherWindowsTests
     <Fact>
     Public Sub AQuickPaymentPaysThePartysPurchaseBillFromABankAndReopens()
         db.Execute("HomeCo", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Steel Supplier', 160)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('City Bank', 220)",
-                   "INSERT INTO Vouchers (VoucherTypesID, VoucherDate, PartyName, PartyLedgerID, VoucherNumber, Amount) SELECT 6, '2027-06-02', 'Steel Supplier', ID, 'P-77', 800 FROM LEDGER WHERE Name = 'Steel Supplier'")
+                   "INSERT INTO Vouchers (VoucherTypesID, VoucherDate, EntityType, PartyName, PartyLedgerID, VoucherNumber, Amount) SELECT 6, '2027-06-02', 'PurchaseVoucher', 'Steel Supplier', ID, 'P-77', 800 FROM LEDGER WHERE Name = 'Steel Supplier'")
         WithMain(Sub(main)
                      Dim f As Form = OtherVoucherWindowsTests.OpenFromGallery(main, "Quick Payments")
                      CType(Field(f, "cboPaymentAccount"), ComboBox).Text = "City Bank"
