@@ -1049,8 +1049,9 @@ Public Class frmVoucher
 
     Private Function PostProcessingOld(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal ledgerID As Integer, ByVal EnteredAmount As Decimal) As Boolean
     End Function
-    ''' <summary>The sub-entries of a line once its amount is entered: its bills, then its cost centres.</summary>
+    ''' <summary>The sub-entries of a line once its amount is entered: the credit limit's warning, its bills, then its cost centres.</summary>
     Private Function PostProcessing(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal AA As AccountingAllocation) As Boolean
+        ShowCreditLimit(rowIndex, colIndex, AA)
         Dim bills As Boolean = DisplayBillwiseForm(rowIndex, colIndex, AA)
         Return DisplayCostAllocationForm(rowIndex, colIndex, AA) OrElse bills
     End Function
@@ -1168,7 +1169,18 @@ Public Class frmVoucher
 
     Private Function ShowCreditLimitOld(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal ledgerId As Integer) As Boolean
     End Function
+    ''' <summary>
+    ''' Warns when a line takes its ledger's balance (debits less credits of the other vouchers' lines,
+    ''' with this line) past the ledger's credit limit (LEDGER.CreditLimit); True when it does.
+    ''' </summary>
     Private Function ShowCreditLimit(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal AA As AccountingAllocation) As Boolean
+        Dim limit As Object = New Global.BELMEVEL.DBMisc().ExecuteQueryReturnField("SELECT CreditLimit FROM LEDGER WHERE ID = @p0", AA.LedgerID)
+        If limit Is Nothing OrElse IsDBNull(limit) OrElse CDec(limit) <= 0 Then Return False
+        Dim saved As Object = New Global.BELMEVEL.DBMisc().ExecuteQueryReturnField("SELECT SUM(CASE WHEN DeemedPositive = 1 THEN Amount ELSE -Amount END) FROM AccountingAllocations WHERE LedgerID = @p0 AND VouchersID <> @p1", AA.LedgerID, VouchersID)
+        Dim balance As Decimal = If(saved Is Nothing OrElse IsDBNull(saved), 0D, CDec(saved)) + If(AA.IsDeemedPositive, AA.Amount, -AA.Amount)
+        If balance <= CDec(limit) Then Return False
+        MessageBox.Show(Me, String.Format("{0}: credit limit {1:N2} exceeded, balance {2:N2} Dr.", AA.LedgerName, CDec(limit), balance), Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        Return True
     End Function
 
     Private Sub ShowCurrentBalance()

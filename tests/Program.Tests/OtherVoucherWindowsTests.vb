@@ -321,4 +321,24 @@ Public Class OtherVoucherWindowsTests
                      Assert.Equal(saved, db.Query("HomeCo", centres).Rows.Cast(Of DataRow)().Select(Function(r) String.Format("{0} {1:0}", r(0), CDec(r(1)))).ToArray())
                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ALineTakingItsLedgerPastItsCreditLimitIsWarnedOf()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name, ParentID, CreditLimit) VALUES ('Limit Buyer', 200, 1000)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Limit Income', 270)")
+        WithMain(Sub(main)
+                     Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Journal")
+                     Dim warnings As New List(Of String)
+                     Dim seen As Action(Of Form) = Sub(d)
+                                                       warnings.Add(CStr(d.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)))
+                                                       d.Close()
+                                                   End Sub
+                     VoucherEntryTests.Enter(voucher, 1, 3, "Limit Buyer")
+                     DialogAnswer = seen
+                     VoucherEntryTests.Enter(voucher, 1, 8, "900")
+                     DialogAnswer = seen
+                     VoucherEntryTests.Enter(voucher, 1, 8, "1500")
+                     DialogAnswer = Nothing
+                     Assert.Equal(New String() {"Limit Buyer: credit limit 1,000.00 exceeded, balance 1,500.00 Dr."}, warnings.ToArray())
+                 End Sub)
+    End Sub
 End Class
