@@ -472,13 +472,39 @@ Public Class frmVoucher
         LoadVoucher(0)
     End Sub
 
+    ''' <summary>
+    ''' The bills a bill-wise ledger's line (LEDGER.IsBillwiseOn) goes to, entered in the bill-wise
+    ''' details dialog; the line keeps them. False when the ledger is not bill-wise or the dialog was left.
+    ''' </summary>
     Private Function DisplayBillwiseForm(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal AA As AccountingAllocation) As Boolean
+        Dim billwise As Object = New Global.BELMEVEL.DBMisc().ExecuteQueryReturnField("SELECT IsBillwiseOn FROM LEDGER WHERE ID = @p0", AA.LedgerID)
+        If billwise Is Nothing OrElse IsDBNull(billwise) OrElse Not CBool(billwise) Then Return False
+        Document.VoucherDate = DTP_VoucherDate.Value.Date
+        Document.VoucherNumber = txtVoucherNo.Text
+        Using bills As IBillWise = ChildWindowFactory.GetBillWiseDetailsWindow()
+            bills.Parameters = New ParamBillwiseDetails With {.AA = AA, .Voucher = Document, .dAmountToAllocate = AA.Amount, .bIsCredit = Not AA.IsDeemedPositive}
+            If bills.ShowDialog() <> DialogResult.OK Then Return False
+        End Using
+        ExtraData(rowIndex)("BA") = AA.List_BillAllocations
+        Return True
     End Function
 
     Private Function DisplayBillwiseFormForForexClass(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal AA As AccountingAllocation) As Boolean
     End Function
 
+    ''' <summary>
+    ''' The cost centres a cost-centre ledger's line (LEDGER.IsCostCentresOn) goes to, entered in the
+    ''' cost allocation dialog; the line keeps them. False when the ledger has no cost centres or the dialog was left.
+    ''' </summary>
     Private Function DisplayCostAllocationForm(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal AA As AccountingAllocation) As Boolean
+        Dim costCentres As Object = New Global.BELMEVEL.DBMisc().ExecuteQueryReturnField("SELECT IsCostCentresOn FROM LEDGER WHERE ID = @p0", AA.LedgerID)
+        If costCentres Is Nothing OrElse IsDBNull(costCentres) OrElse Not CBool(costCentres) Then Return False
+        Using centres As ICostAllocation = ChildWindowFactory.GetCostAllocationWindow()
+            CType(centres, XtraBaseDialog).Parameters = New ParamCostAllocation With {.AA = AA, .Voucher = Document, .CostAllocationAmount = AA.Amount, .DrCrFlag = If(AA.IsDeemedPositive, "Dr", "Cr")}
+            If centres.ShowDialog() <> DialogResult.OK Then Return False
+        End Using
+        ExtraData(rowIndex)("CA") = AA.List_CategoryAllocations
+        Return True
     End Function
 
     Private Sub DisplayCurrencyForm(ByVal dRow As Integer, ByVal AA As AccountingAllocation)
@@ -628,6 +654,16 @@ Public Class frmVoucher
         If GetProperty(rowIndex, "IA") IsNot Nothing Then
             For Each IA As InventoryAllocation In CType(GetProperty(rowIndex, "IA"), InventoryAllocations).ToList()
                 AA.List_InventoryAllocations.Add(IA)
+            Next
+        End If
+        If GetProperty(rowIndex, "BA") IsNot Nothing Then
+            For Each BA As IBillAllocation In CType(GetProperty(rowIndex, "BA"), IEnumerable).Cast(Of IBillAllocation)().ToList()
+                AA.List_BillAllocations.Add(BA)
+            Next
+        End If
+        If GetProperty(rowIndex, "CA") IsNot Nothing Then
+            For Each CA As ICategoryAllocation In CType(GetProperty(rowIndex, "CA"), IEnumerable).Cast(Of ICategoryAllocation)().ToList()
+                AA.List_CategoryAllocations.Add(CA)
             Next
         End If
         AA.IsDeemedPositive = grd(rowIndex, eCol.DrCr).Text = "Dr"
@@ -954,6 +990,8 @@ Public Class frmVoucher
             grd(grd.RowCount, eCol.Particulars).Text = CheckNullString(New Global.BELMEVEL.DBMisc().ExecuteQueryReturnField("SELECT Name FROM LEDGER WHERE ID = @p0", AA.LedgerID))
             ExtraData(grd.RowCount) = New Hashtable From {{"LedgerID", AA.LedgerID}}
             If AA.List_InventoryAllocations.Count > 0 Then ExtraData(grd.RowCount)("IA") = AA.List_InventoryAllocations
+            If AA.List_BillAllocations.Count > 0 Then ExtraData(grd.RowCount)("BA") = AA.List_BillAllocations
+            If AA.List_CategoryAllocations.Count > 0 Then ExtraData(grd.RowCount)("CA") = AA.List_CategoryAllocations
             grd.SetText(grd.RowCount, If(AA.IsDeemedPositive, eCol.DebitAmt, eCol.CreditAmt), AA.Amount.ToString("0.##"))
         Next
         DTP_VoucherDate.Value = v.VoucherDate
@@ -1011,7 +1049,11 @@ Public Class frmVoucher
 
     Private Function PostProcessingOld(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal ledgerID As Integer, ByVal EnteredAmount As Decimal) As Boolean
     End Function
+    ''' <summary>The sub-entries of a line once its amount is entered: the credit limit's warning, its bills, then its cost centres.</summary>
     Private Function PostProcessing(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal AA As AccountingAllocation) As Boolean
+        ShowCreditLimit(rowIndex, colIndex, AA)
+        Dim bills As Boolean = DisplayBillwiseForm(rowIndex, colIndex, AA)
+        Return DisplayCostAllocationForm(rowIndex, colIndex, AA) OrElse bills
     End Function
 
     ''' <summary>Shows the print preview of the voucher on screen once it is saved.</summary>
@@ -1127,7 +1169,18 @@ Public Class frmVoucher
 
     Private Function ShowCreditLimitOld(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal ledgerId As Integer) As Boolean
     End Function
+    ''' <summary>
+    ''' Warns when a line takes its ledger's balance (debits less credits of the other vouchers' lines,
+    ''' with this line) past the ledger's credit limit (LEDGER.CreditLimit); True when it does.
+    ''' </summary>
     Private Function ShowCreditLimit(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal AA As AccountingAllocation) As Boolean
+        Dim limit As Object = New Global.BELMEVEL.DBMisc().ExecuteQueryReturnField("SELECT CreditLimit FROM LEDGER WHERE ID = @p0", AA.LedgerID)
+        If limit Is Nothing OrElse IsDBNull(limit) OrElse CDec(limit) <= 0 Then Return False
+        Dim saved As Object = New Global.BELMEVEL.DBMisc().ExecuteQueryReturnField("SELECT SUM(CASE WHEN DeemedPositive = 1 THEN Amount ELSE -Amount END) FROM AccountingAllocations WHERE LedgerID = @p0 AND VouchersID <> @p1", AA.LedgerID, VouchersID)
+        Dim balance As Decimal = If(saved Is Nothing OrElse IsDBNull(saved), 0D, CDec(saved)) + If(AA.IsDeemedPositive, AA.Amount, -AA.Amount)
+        If balance <= CDec(limit) Then Return False
+        MessageBox.Show(Me, String.Format("{0}: credit limit {1:N2} exceeded, balance {2:N2} Dr.", AA.LedgerName, CDec(limit), balance), Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        Return True
     End Function
 
     Private Sub ShowCurrentBalance()
@@ -1193,6 +1246,7 @@ Public Class frmVoucher
             Case eCol.DebitAmt, eCol.CreditAmt
                 If sValue <> String.Empty AndAlso Not IsNumeric(sValue) Then Return False
                 grd.SetText(rowIndex, colIndex, sValue)
+                If sValue <> String.Empty AndAlso GetProperty(rowIndex, "LedgerID") IsNot Nothing Then PostProcessing(rowIndex, colIndex, GetAccountingAllocationObject(rowIndex))
                 ShowDebitCreditTotal(rowIndex)
                 IfTotalsNotEqualThenAddNewRow(rowIndex, False)
         End Select

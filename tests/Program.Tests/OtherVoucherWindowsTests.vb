@@ -114,7 +114,7 @@ Public Class OtherVoucherWindowsTests
 
     <Fact>
     Public Sub APOSBillWithTwoItemsPaidByATenderIsSavedWithItsItemsAndTheChangeGivenBackAndReopens()
-        db.Execute("HomeCo", "INSERT INTO tblStockItem (Name) VALUES ('Pen')", "INSERT INTO tblStockItem (Name) VALUES ('Notebook')", "INSERT INTO LEDGER (Name, GroupsID) VALUES ('Counter Sales', 230)", "INSERT INTO LEDGER (Name, GroupsID) VALUES ('Till', 210)", "INSERT INTO tblTender (Name, LedgerID) SELECT 'Cash tender', ID FROM LEDGER WHERE Name = 'Till'")
+        db.Execute("HomeCo", "INSERT INTO tblStockItem (Name) VALUES ('Pen')", "INSERT INTO tblStockItem (Name) VALUES ('Notebook')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Counter Sales', 230)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Till', 210)", "INSERT INTO tblTender (Name, LedgerID) SELECT 'Cash tender', ID FROM LEDGER WHERE Name = 'Till'")
         WithMain(Sub(main)
                      Dim f As Form = OpenFromGallery(main, "POS Invoice")
                      f.Controls.Find("dtp_VoucherDate", True).Single().Text = "10/06/2027"
@@ -210,7 +210,7 @@ Public Class OtherVoucherWindowsTests
 
     <Fact>
     Public Sub RecurringVouchersShareTheAmountOverTheRangeSkippingHolidaysAndAreSavedAsPayments()
-        db.Execute("HomeCo", "INSERT INTO LEDGER (Name, GroupsID) VALUES ('Office Tea', 280)", "INSERT INTO LEDGER (Name, GroupsID) VALUES ('Petty Cash', 210)")
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Office Tea', 280)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Petty Cash', 210)")
         WithMain(Sub(main)
                      Dim f As Form = OpenFromGallery(main, "Recurring Vouchers")
                      CType(Field(f, "cmbExpense"), ComboBox).Text = "Office Tea"
@@ -240,6 +240,105 @@ Public Class OtherVoucherWindowsTests
                          f.Close()
                      Next
                      Assert.Equal(New String() {"frmStockJournal", "frmPhysicalStock", "frmManufacturingJournal", "frmVoucher", "frmPOS", "frmPhysicalStockWorksheet", "frmProcessJournal", "frmManufacturingProcessOrder", "frmCommissionJournal", "frmExcisePymtRcptNew", "frmQuickPayments", "frmAdditionalCostOfPurchase", "frmRecurr"}, opened.ToArray())
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AVoucherDrilledDownFromTheVoucherListOpensInTheWindowOfItsKind()
+        db.Execute("HomeCo", "INSERT INTO Vouchers (VoucherTypesID, VoucherDate, EntityType, VoucherNumber, Reference) VALUES (23, '2027-06-11', 'StockJournal', 'SJ-D1', 'DRILL-SJ')")
+        Dim id As Integer = CInt(db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Reference = 'DRILL-SJ'").Rows(0)(0))
+        WithMain(Sub(main)
+                     Dim vouchers As Form = OpenFromGallery(main, "frmEditVouchers")
+                     Dim rows As DataTable = CType(CType(vouchers.Controls.Find("grd", True).Single(), DataGridView).DataSource, DataTable)
+                     CType(Field(vouchers, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView).FocusedRowHandle = rows.Rows.IndexOf(rows.Select("VouchersID = " & id).Single())
+                     GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(vouchers.Controls.Find("grd", True).Single(), New Object() {EventArgs.Empty})
+                     Dim opened As Form = main.MdiChildren.Last(Function(f) f.GetType().Name = "frmStockJournal")
+                     Assert.Equal("DRILL-SJ", opened.Controls.Find("txt_ReferenceNo", True).Single().Text)
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ABillwiseLedgersLineTakesItsBillsFromTheBillwiseDialogAndKeepsThemWhenReopened()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name, ParentID, IsBillwiseOn) VALUES ('Bill Buyer', 200, 1)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Bill Cash', 210)")
+        Dim bills As String = "SELECT b.BillType, b.Name, b.Amount FROM BillAllocations b INNER JOIN Vouchers v ON v.VouchersID = b.VouchersID WHERE v.Narration = 'Bills received' ORDER BY b.Amount DESC"
+        WithMain(Sub(main)
+                     Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Receipt")
+                     voucher.Controls.Find("txt_Narration", True).Single().Text = "Bills received"
+                     VoucherEntryTests.Enter(voucher, 1, 3, "Bill Buyer")
+                     Dim shown As String = Nothing
+                     DialogAnswer = Sub(d)
+                                        Dim g As GridExtensions.DataEntryGrid = CType(d.Controls.Find("grd", True).Single(), GridExtensions.DataEntryGrid)
+                                        shown = g(1, 1).Text & " " & g(1, 3).Text
+                                        Assert.False(Enter(d, "grd", 1, 1, "Old Ref"))
+                                        Enter(d, "grd", 1, 1, "Agst Ref") : Enter(d, "grd", 1, 2, "INV-5") : Enter(d, "grd", 1, 3, "300")
+                                        Enter(d, "grd", 2, 1, "On Account") : Enter(d, "grd", 2, 3, "200")
+                                        CType(d.Controls.Find("btnAccept", True).Single(), Button).PerformClick()
+                                    End Sub
+                     VoucherEntryTests.Enter(voucher, 1, 9, "500")
+                     Assert.Equal("New Ref 500", shown)
+                     VoucherEntryTests.Enter(voucher, 2, 3, "Bill Cash")
+                     VoucherEntryTests.Enter(voucher, 2, 8, "500")
+                     Press(voucher, Keys.Control Or Keys.A)
+                     Dim saved As String() = db.Query("HomeCo", bills).Rows.Cast(Of DataRow)().Select(Function(r) String.Format("{0} {1} {2:0}", r(0), r(1), CDec(r(2)))).ToArray()
+                     Assert.Equal(New String() {"1 INV-5 300", "3  200"}, saved)
+
+                     ' Reopened and saved again, the line keeps its bills.
+                     Using reopened As New BELMEVEL.Transaction.frmVouchers(db.Query("HomeCo", "SELECT * FROM Vouchers WHERE Narration = 'Bills received'").Rows(0))
+                         reopened.MdiParent = main
+                         reopened.Show()
+                         Press(reopened, Keys.Control Or Keys.A)
+                     End Using
+                     Assert.Equal(saved, db.Query("HomeCo", bills).Rows.Cast(Of DataRow)().Select(Function(r) String.Format("{0} {1} {2:0}", r(0), r(1), CDec(r(2)))).ToArray())
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ACostCentreLedgersLineTakesItsCostCentresFromTheCostAllocationDialogAndKeepsThemWhenReopened()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name, ParentID, IsCostCentresOn) VALUES ('Centre Rent', 280, 1)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Centre Cash', 210)", "INSERT INTO tblCostCentre (Name) VALUES ('Head Office'), ('Branch')")
+        Dim centres As String = "SELECT c.Name, c.Amount FROM CostCentreAllocation c INNER JOIN Vouchers v ON v.VouchersID = c.VouchersID WHERE v.Narration = 'Rent shared' ORDER BY c.Amount DESC"
+        WithMain(Sub(main)
+                     Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Payment")
+                     voucher.Controls.Find("txt_Narration", True).Single().Text = "Rent shared"
+                     VoucherEntryTests.Enter(voucher, 1, 3, "Centre Rent")
+                     DialogAnswer = Sub(d)
+                                        Assert.False(Enter(d, "grd", 1, 1, "Warehouse"))
+                                        Enter(d, "grd", 1, 1, "Head Office") : Enter(d, "grd", 1, 2, "600")
+                                        Enter(d, "grd", 2, 1, "Branch") : Enter(d, "grd", 2, 2, "300")
+                                        CType(d.Controls.Find("btnAccept", True).Single(), Button).PerformClick()
+                                    End Sub
+                     VoucherEntryTests.Enter(voucher, 1, 8, "900")
+                     VoucherEntryTests.Enter(voucher, 2, 3, "Centre Cash")
+                     VoucherEntryTests.Enter(voucher, 2, 9, "900")
+                     Press(voucher, Keys.Control Or Keys.A)
+                     Dim saved As String() = db.Query("HomeCo", centres).Rows.Cast(Of DataRow)().Select(Function(r) String.Format("{0} {1:0}", r(0), CDec(r(1)))).ToArray()
+                     Assert.Equal(New String() {"Head Office 600", "Branch 300"}, saved)
+
+                     Using reopened As New BELMEVEL.Transaction.frmVouchers(db.Query("HomeCo", "SELECT * FROM Vouchers WHERE Narration = 'Rent shared'").Rows(0))
+                         reopened.MdiParent = main
+                         reopened.Show()
+                         Press(reopened, Keys.Control Or Keys.A)
+                     End Using
+                     Assert.Equal(saved, db.Query("HomeCo", centres).Rows.Cast(Of DataRow)().Select(Function(r) String.Format("{0} {1:0}", r(0), CDec(r(1)))).ToArray())
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ALineTakingItsLedgerPastItsCreditLimitIsWarnedOf()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name, ParentID, CreditLimit) VALUES ('Limit Buyer', 200, 1000)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Limit Income', 270)")
+        WithMain(Sub(main)
+                     Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Journal")
+                     Dim warnings As New List(Of String)
+                     Dim seen As Action(Of Form) = Sub(d)
+                                                       warnings.Add(CStr(d.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)))
+                                                       d.Close()
+                                                   End Sub
+                     VoucherEntryTests.Enter(voucher, 1, 3, "Limit Buyer")
+                     DialogAnswer = seen
+                     VoucherEntryTests.Enter(voucher, 1, 8, "900")
+                     DialogAnswer = seen
+                     VoucherEntryTests.Enter(voucher, 1, 8, "1500")
+                     DialogAnswer = Nothing
+                     Assert.Equal(New String() {"Limit Buyer: credit limit 1,000.00 exceeded, balance 1,500.00 Dr."}, warnings.ToArray())
                  End Sub)
     End Sub
 End Class
