@@ -44,15 +44,20 @@ Public Class frmExcisePymtRcptNew
     ''' <summary>The kind of voucher the screen enters.</summary>
     Private VoucherType As VoucherTypes
 
-    ''' <summary>Ledgers (ID, Name) under groups of the given group types.</summary>
+    ''' <summary>Ledgers (ID, Name) under the groups of the given group types or their sub-groups: Current the current assets
+    ''' (cash, bank), Advices the loans and advances, the duty kinds the duties and taxes.</summary>
     Private Function GetLedgerListByGroupType1(ByVal groupTypes As Integer()) As DataTable
-        Dim names As New List(Of String)
-        Dim values As New List(Of Object)
-        For i As Integer = 0 To groupTypes.Length - 1
-            names.Add("@p" & i) : values.Add(groupTypes(i))
-        Next
-        Return New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT l.ID, l.Name FROM Ledger l INNER JOIN Groups g ON g.ID = l.GroupID WHERE g.GroupType IN (" & String.Join(", ", names.ToArray()) & ") ORDER BY l.Name", values.ToArray())
+        Dim groups As String() = groupTypes.Select(Function(t) If(t = eGroupType.Current, "Current Assets", If(t = eGroupType.Advices, "Loans & Advances (Asset)", "Duties & Taxes"))).Distinct().ToArray()
+        Dim names As String = String.Join(", ", groups.Select(Function(g, i) "@p" & i))
+        Return New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT ID, Name FROM LEDGER WHERE COALESCE(ParentID, 0) IN (SELECT GroupID FROM [Group] WHERE Name IN (" & names & ") OR ParentID IN (SELECT GroupID FROM [Group] WHERE Name IN (" & names & "))) ORDER BY Name", groups)
     End Function
+
+    ''' <summary>The screen takes entries once it has loaded (the base's edit mode is a saved voucher's).</summary>
+    Private Shadows ReadOnly Property IsInEditMode() As Boolean
+        Get
+            Return IsLoadCompleted
+        End Get
+    End Property
 
     ''' <summary>An amount with Dr or Cr after it: positive is the ledger's own side (debit for debit-natured ledgers).</summary>
     Private Function ReturnAmountwithDrCr(ByVal amount As Decimal, ByVal ledgerType As eLedgerType) As String
@@ -272,6 +277,8 @@ Public Class frmExcisePymtRcptNew
 
     Private Sub BeforeLoad()
 
+        FillLedgerDataTable()
+        InitializeGrid()
         PopulatePartyLedgerCombo()
         PopulateArrearsCombo()
 
@@ -284,7 +291,7 @@ Public Class frmExcisePymtRcptNew
         ' otherwise (the loop exits with i = 3).
         For i = 2 To iStartRow + 1
 
-            If IsDBNull(grd.Item(i, eCol.Particulars).Value) = True OrElse grd.Item(i, eCol.Particulars).Value.ToString() = "" OrElse grd.Item(i, eCol.Particulars).Value = 0 Then Exit For
+            If IsDBNull(grd.Item(i, eCol.Particulars).Value) = True OrElse grd.Item(i, eCol.Particulars).Value.ToString() = "" OrElse grd.Item(i, eCol.Particulars).Value.ToString() = "0" Then Exit For
 
         Next
 
@@ -350,9 +357,25 @@ Public Class frmExcisePymtRcptNew
 
     End Sub
 
+    ''' <summary>Shows the saved voucher (number, date, narration, the party's Dr line and the duty lines), or a new one's number.</summary>
     Private Sub FillVouchersData(ByVal iVouchersID As Integer)
-
-
+        Dim db As New Global.BELMEVEL.DBMisc()
+        Me.Voucher = New DRADEREL.GeneralVoucher()
+        If iVouchersID = 0 Then
+            DTP_VoucherDate.Value = StartDateTime
+            DisplayNewVoucherNumber()
+        End If
+        For Each r As DataRow In db.GetDataTableSQL("SELECT VoucherNumber, VoucherDate, Narration FROM Vouchers WHERE VouchersID = @p0", iVouchersID).Rows
+            txtVoucherNo.Text = r(0) & "" : DTP_VoucherDate.Value = CDate(r(1)) : txt_Narration.Text = r(2) & ""
+        Next
+        For Each r As DataRow In db.GetDataTableSQL("SELECT a.LedgerID, l.Name, a.Amount, a.Narration, a.DeemedPositive FROM AccountingAllocations a INNER JOIN LEDGER l ON l.ID = a.LedgerID WHERE a.VouchersID = @p0 ORDER BY a.AccountingAllocationsID", iVouchersID).Rows
+            If CBool(r(4)) Then
+                Cbo_PartyLedgerList.ItemDataLong = CInt(r(0))
+            Else
+                Voucher.LIST_ACCOUNTINGALLOCATIONS.Add(New DRADEREL.AccountingAllocation With {.AccountingLedgerID = CInt(r(0)), .LedgerName = CStr(r(1)), .Amount = Math.Round(CDec(r(2)), 2), .Narration = r(3) & ""})
+            End If
+        Next
+        UpdateGridWithNewDataTable()
     End Sub
 
 
@@ -365,7 +388,11 @@ Public Class frmExcisePymtRcptNew
 
         On Error GoTo Err_Handler
 
-        Dim oAA As DRADEREL.AccountingAllocation
+        Dim oAA As DRADEREL.AccountingAllocation = Nothing
+        Dim found As DataRow() = dtEOLLedgers.Select("Name = '" & grd.Item(iRow, eCol.Particulars).Text.Trim().Replace("'", "''") & "'")
+
+        If found.Length > 0 Then oAA = New DRADEREL.AccountingAllocation With {.AccountingLedgerID = CInt(found(0)("ID")), .LedgerName = CStr(found(0)("Name")), _
+            .Amount = CDec(Val(grd.Item(iRow, eCol.Amount).Text.Replace(",", ""))), .Narration = grd.Item(iRow, eCol.ExtraData).Text}
 
         Return oAA
 
@@ -396,7 +423,7 @@ Err_Handler:
 
         If Me.Cbo_PartyLedgerList.SelectedIndex >= 0 Then
 
-            ledgerID = Cbo_PartyLedgerList.SelectedValue
+            ledgerID = Cbo_PartyLedgerList.ItemDataLong
 
             With oAA
                 .AccountingLedgerID = ledgerID
@@ -428,6 +455,13 @@ Err_Handler:
         Voucher.InstrumentDate = CheckAndReturnDBNullValue(Me.dtpCheque.Value.Date, BaseDBDataTypes.SqlDate)
 
         Voucher.Narration = CheckAndReturnDBNullValue(Me.txt_Narration.Text.Trim, BaseDBDataTypes.SqlString)
+
+        ' Allocation 0 is the party (a ledger of 0 when none is chosen), then the grid's lines with an amount.
+        Voucher.LIST_ACCOUNTINGALLOCATIONS.Add(If(GetPartyLedgerObject(), New DRADEREL.AccountingAllocation))
+        For r As Integer = iStartRow To grd.RowCount
+            Dim oAA As DRADEREL.AccountingAllocation = GetAccountingAllocationObject(r)
+            If oAA IsNot Nothing AndAlso oAA.Amount <> 0 Then Voucher.LIST_ACCOUNTINGALLOCATIONS.Add(oAA)
+        Next
 
     End Sub
 
@@ -495,6 +529,8 @@ Err_Handler:
         BeforeLoad()
 
         MyBase.LoadVoucher(VouchersID)
+
+        FillVouchersData(VouchersID)
 
         If VouchersID > 0 Then
             ' Only an existing voucher runs the date handler here, which sets the day-of-week
@@ -591,10 +627,10 @@ Err_Handler:
         Dim iParentAALID As Integer = 0, iOtherAALID As Integer
 
         ' iParentAALID holds the ledger ID of allocation 0. If no party ledger is set it stays 0
-        ' and Save returns without writing anything.
+        ' and Save returns without writing anything, as it does with no line.
         iParentAALID = Voucher.AccountingAllocations(0).AccountingLedgerID
 
-        If iParentAALID = 0 Then Exit Sub
+        If iParentAALID = 0 OrElse Voucher.AccountingAllocations.Count < 2 Then Exit Sub
 
         BeginTrans()
         ' Allocation 1 is inserted before the master exists, with voucher ID 0 and parent 0. Its
@@ -604,15 +640,19 @@ Err_Handler:
                                        Me.dtpDutyTakeDate.Value.Date, Me.txtChequeNo.Text, Me.dtpCheque.Value)
 
         If Not Me.InsertVoucherMaster(Me.VoucherTypeID, Me.Voucher.VoucherDate, iOtherAALID, _
-                                              , , Narration:=Me.txt_Narration.Text, _
+                                              iParentAALID, Me.Voucher.VoucherNumber, Narration:=Me.txt_Narration.Text, _
                                               TransactionAmount:=Me.Voucher.TotalAmount) Then
             HandleError(0, "Problem while adding voucher")
         End If
 
+        ' The party's own line: Dr the total of the lines, which the lines after the first name as their parent.
+        Dim iPartyAALID As Integer = InsertAccountingAllocations(Voucher.VoucherTypeID, Me.VouchersID, Me.DTP_VoucherDate.Value.Date, iParentAALID, _
+                                       Voucher.TotalAmount, 0, Voucher.Narration, bDeemedPositive:=True)
+
         ' CommitTrans runs whether or not the master insert reported success.
         CommitTrans()
 
-        OnMasterSave(New MasterSaveEventArgs(Me.VouchersID, Me.ChequeNumber, Me.ChequeDate, Me.Voucher.VoucherDate, Me.txt_Narration.Text, Me.Voucher.TotalAmount))
+        OnMasterSave(New MasterSaveEventArgs(Me.VouchersID, Me.ChequeNumber, Me.ChequeDate, Me.Voucher.VoucherDate, Me.txt_Narration.Text, Me.Voucher.TotalAmount) With {.AccountingAllocationID = iPartyAALID})
 
     End Sub
 
@@ -669,8 +709,8 @@ Err_Handler:
 
             Me.grd.RowCount = Voucher.AccountingAllocations.Count + 1
 
-            ' Adding a Blank Row
-            AddNewRow(Voucher.AccountingAllocations.Count)
+            ' Adding a Blank Row after the last line (with none, AddNewRow itself moves from 0 to row 1)
+            AddNewRow(Voucher.AccountingAllocations.Count + Math.Sign(Voucher.AccountingAllocations.Count))
 
             Me.ShowTotal()
         Catch ex As Exception
@@ -679,8 +719,14 @@ Err_Handler:
 
     End Sub
 
+    ''' <summary>False for an A-IV account that is not a duty ledger; an amount on the last row opens a row after it.</summary>
     Private Function ValidateGrid(ByRef dRow As Integer, ByRef dCol As Integer, ByVal sValue As String, ByVal iID As Integer) As Boolean
-
+        If dCol = eCol.Particulars AndAlso sValue.Trim() <> String.Empty AndAlso dtEOLLedgers.Select("Name = '" & sValue.Trim().Replace("'", "''") & "'").Length = 0 Then
+            grd.Notify(Text, "No duty ledger of that name.", dRow, dCol)
+            Return False
+        End If
+        If dCol = eCol.Amount AndAlso dRow = grd.RowCount AndAlso Val(sValue.Replace(",", "")) <> 0 Then AddNewRow(dRow + 1)
+        Return True
 
     End Function
 
@@ -786,8 +832,9 @@ Err_Handler:
         If Me.IsInEditMode Then
             If ValidateGrid(rowIndex, colIndex, value, ID) Then
             Else
-                ' A cell is marked validated only when ValidateGrid returns False.
+                ' A cell ValidateGrid refuses is marked validated and keeps the cursor.
                 Me.grd.Item(rowIndex, colIndex).WasValidated = True
+                Cancel = True
             End If
         End If
 

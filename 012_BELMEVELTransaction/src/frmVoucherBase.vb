@@ -292,11 +292,11 @@ Public Class frmVoucherBase
 
     ''' <summary>
     ''' Guess: writes one accounting allocation (ledger, amount, narration, instrument) of the voucher
-    ''' in the open transaction and gives its new id; ParentID links it to the allocation it offsets.
+    ''' in the open transaction and gives its new id; ParentID links it to the allocation it offsets, bDeemedPositive makes it a debit.
     ''' </summary>
-    Protected Function InsertAccountingAllocations(ByVal iVoucherTypeID As Integer, ByVal iVouchersID As Integer, ByVal dVoucherDate As Date, ByVal iLedgerID As Integer, ByVal dAmount As Decimal, ByVal iParentID As Integer, ByVal sNarration As String, Optional ByVal dAccrualDate As Date = Nothing, Optional ByVal sInstrumentNo As String = Nothing, Optional ByVal dInstrumentDate As Date = Nothing, Optional ByVal iCostCentreID As Integer = 0, Optional ByVal iCurrencyID As Integer = 0, Optional ByVal dForexAmount As Decimal = 0, Optional ByVal sChqNo As String = Nothing) As Integer
-        Return CInt(ExecuteScalarInTrans("INSERT INTO AccountingAllocations (VouchersID, LedgerID, Amount, ParentID, Narration, AccrualDate, InstrumentNo, InstrumentDate) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7); SELECT SCOPE_IDENTITY()", _
-            iVouchersID, iLedgerID, dAmount, iParentID, sNarration, If(dAccrualDate = Nothing, Nothing, CObj(dAccrualDate)), If(sChqNo, sInstrumentNo), If(dInstrumentDate = Nothing, Nothing, CObj(dInstrumentDate))))
+    Protected Function InsertAccountingAllocations(ByVal iVoucherTypeID As Integer, ByVal iVouchersID As Integer, ByVal dVoucherDate As Date, ByVal iLedgerID As Integer, ByVal dAmount As Decimal, ByVal iParentID As Integer, ByVal sNarration As String, Optional ByVal dAccrualDate As Date = Nothing, Optional ByVal sInstrumentNo As String = Nothing, Optional ByVal dInstrumentDate As Date = Nothing, Optional ByVal iCostCentreID As Integer = 0, Optional ByVal iCurrencyID As Integer = 0, Optional ByVal dForexAmount As Decimal = 0, Optional ByVal sChqNo As String = Nothing, Optional ByVal bDeemedPositive As Boolean = False) As Integer
+        Return CInt(ExecuteScalarInTrans("INSERT INTO AccountingAllocations (VouchersID, LedgerID, Amount, ParentID, Narration, AccrualDate, InstrumentNo, InstrumentDate, DeemedPositive) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8); SELECT SCOPE_IDENTITY()", _
+            iVouchersID, iLedgerID, dAmount, iParentID, sNarration, If(dAccrualDate = Nothing, Nothing, CObj(dAccrualDate)), If(sChqNo, sInstrumentNo), If(dInstrumentDate = Nothing, Nothing, CObj(dInstrumentDate)), bDeemedPositive))
     End Function
 
     ''' <summary>

@@ -1,0 +1,39 @@
+Imports System.Data
+Imports BELMEVEL.UI
+
+''' <summary>The excise payment window (012 frmExcisePymtRcptNew), opened from the vouchers gallery (Alt+T).</summary>
+<Collection("Company")>
+Public Class ExcisePaymentWindowTests
+    Private ReadOnly db As CompanyDatabaseFixture
+
+    Public Sub New(ByVal fixture As CompanyDatabaseFixture)
+        db = fixture
+    End Sub
+
+    <Fact>
+    Public Sub AnExcisePaymentTakesItsDutyLinesSavesThemWithThePartysLineAndReopens()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name, ParentID) VALUES ('PLA Bank', 220)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Basic Excise Duty', 140)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Education Cess', 140)")
+        VoucherJobsTests.WithMain(Sub(main)
+                                      main.Show()
+                                      Dim f As Form = OtherVoucherWindowsTests.OpenFromGallery(main, "Excise Payment")
+                                      CType(Field(f, "Cbo_PartyLedgerList"), ComboBox).Text = "PLA Bank"
+                                      f.Controls.Find("txt_Narration", True).Single().Text = "Duty for June"
+                                      Assert.False(OtherVoucherWindowsTests.Enter(f, "grd", 1, 1, "PLA Bank"))
+                                      OtherVoucherWindowsTests.Enter(f, "grd", 1, 1, "Basic Excise Duty")
+                                      OtherVoucherWindowsTests.Enter(f, "grd", 1, 3, "1000")
+                                      OtherVoucherWindowsTests.Enter(f, "grd", 2, 1, "Education Cess")
+                                      OtherVoucherWindowsTests.Enter(f, "grd", 2, 3, "20")
+                                      Assert.Equal({"Do you want to enter the Optional Counterfoil Number for the entries?"}, VoucherJobsTests.Answering(Sub(d) d.Close(), Sub() CType(f.Controls.Find("btnSave", True).Single(), Button).PerformClick()))
+
+                                      Dim lines As DataTable = db.Query("HomeCo", "SELECT l.Name, a.Amount, a.DeemedPositive, a.ParentID, a.AccountingAllocationsID FROM Vouchers v INNER JOIN AccountingAllocations a ON a.VouchersID = v.VouchersID INNER JOIN LEDGER l ON l.ID = a.LedgerID WHERE v.Narration = 'Duty for June' ORDER BY a.AccountingAllocationsID")
+                                      Assert.Equal(New String() {"Basic Excise Duty 1000.00 False", "PLA Bank 1020.00 True", "Education Cess 20.00 False"}, lines.Rows.Cast(Of DataRow)().Select(Function(r) String.Format("{0} {1:0.00} {2}", r(0), CDec(r(1)), CBool(r(2)))).ToArray())
+                                      Assert.Equal(lines.Rows(1)(4), lines.Rows(2)(3))
+                                      Dim id As Integer = CInt(db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Narration = 'Duty for June'").Rows(0)(0))
+                                      Using reopened As New BELMEVEL.Transaction.frmExcisePymtRcptNew(id, False)
+                                          reopened.Show()
+                                          Assert.Equal("PLA Bank", reopened.Controls.Find("Cbo_PartyLedgerList", True).Single().Text)
+                                          Assert.Equal(New String() {"Basic Excise Duty|1000.00", "Education Cess|20.00", "|0.00"}, OtherVoucherWindowsTests.Rows(reopened, "grd", 1, 1, 3))
+                                      End Using
+                                  End Sub)
+    End Sub
+End Class
