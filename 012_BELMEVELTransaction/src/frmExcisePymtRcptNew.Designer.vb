@@ -344,7 +344,7 @@ Partial Class frmExcisePymtRcptNew
         Me.Panel4.Controls.Add(Me.lbl_VoucherTypeName)
         Me.Panel4.Controls.Add(Me.lbl_No)
         Me.Panel4.Controls.Add(Me.txtVoucherNo)
-        Me.Panel4.Dock = System.Windows.Forms.DockStyle.Left
+        Me.Panel4.Dock = System.Windows.Forms.DockStyle.Top
         Me.Panel4.Location = New System.Drawing.Point(0, 0)
         Me.Panel4.Name = "Panel4"
         Me.Panel4.Padding = New System.Windows.Forms.Padding(0, 5, 0, 2)
@@ -382,7 +382,7 @@ Partial Class frmExcisePymtRcptNew
         '
         Me.Panel3.BackColor = System.Drawing.Color.Transparent
         Me.Panel3.Controls.Add(Me.pnlVoucherDate)
-        Me.Panel3.Dock = System.Windows.Forms.DockStyle.Right
+        Me.Panel3.Dock = System.Windows.Forms.DockStyle.Top
         Me.Panel3.Location = New System.Drawing.Point(451, 0)
         Me.Panel3.Name = "Panel3"
         Me.Panel3.Padding = New System.Windows.Forms.Padding(0, 2, 0, 2)

@@ -23,7 +23,6 @@ Public Class frmExcisePymtRcptNew
 
     Private Voucher As DRADEREL.GeneralVoucher
 
-    Private VoucherTypeID As Integer
     Private voucherDate As Date
     Private Const iStartRow As Integer = 1
 
@@ -291,7 +290,7 @@ Public Class frmExcisePymtRcptNew
         ' otherwise (the loop exits with i = 3).
         For i = 2 To iStartRow + 1
 
-            If IsDBNull(grd.Item(i, eCol.Particulars).Value) = True OrElse grd.Item(i, eCol.Particulars).Value.ToString() = "" OrElse grd.Item(i, eCol.Particulars).Value.ToString() = "0" Then Exit For
+            If IsDBNull(grd.Item(i, eCol.Particulars).Value) = True OrElse Convert.ToString(grd.Item(i, eCol.Particulars).Value) = "" OrElse grd.Item(i, eCol.Particulars).Value.ToString() = "0" Then Exit For
 
         Next
 
@@ -454,7 +453,7 @@ Err_Handler:
         Voucher.InstrumentNo = CheckAndReturnDBNullValue(Me.txtChequeNo.Text, BaseDBDataTypes.SqlString)
         Voucher.InstrumentDate = CheckAndReturnDBNullValue(Me.dtpCheque.Value.Date, BaseDBDataTypes.SqlDate)
 
-        Voucher.Narration = CheckAndReturnDBNullValue(Me.txt_Narration.Text.Trim, BaseDBDataTypes.SqlString)
+        Voucher.Narration = Me.txt_Narration.Text.Trim
 
         ' Allocation 0 is the party (a ledger of 0 when none is chosen), then the grid's lines with an amount.
         Voucher.LIST_ACCOUNTINGALLOCATIONS.Add(If(GetPartyLedgerObject(), New DRADEREL.AccountingAllocation))

@@ -28,12 +28,12 @@ Public Class ExcisePaymentWindowTests
                                       Dim lines As DataTable = db.Query("HomeCo", "SELECT l.Name, a.Amount, a.DeemedPositive, a.ParentID, a.AccountingAllocationsID FROM Vouchers v INNER JOIN AccountingAllocations a ON a.VouchersID = v.VouchersID INNER JOIN LEDGER l ON l.ID = a.LedgerID WHERE v.Narration = 'Duty for June' ORDER BY a.AccountingAllocationsID")
                                       Assert.Equal(New String() {"Basic Excise Duty 1000.00 False", "PLA Bank 1020.00 True", "Education Cess 20.00 False"}, lines.Rows.Cast(Of DataRow)().Select(Function(r) String.Format("{0} {1:0.00} {2}", r(0), CDec(r(1)), CBool(r(2)))).ToArray())
                                       Assert.Equal(lines.Rows(1)(4), lines.Rows(2)(3))
-                                      Dim id As Integer = CInt(db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Narration = 'Duty for June'").Rows(0)(0))
-                                      Using reopened As New BELMEVEL.Transaction.frmExcisePymtRcptNew(id, False)
-                                          reopened.Show()
-                                          Assert.Equal("PLA Bank", reopened.Controls.Find("Cbo_PartyLedgerList", True).Single().Text)
-                                          Assert.Equal(New String() {"Basic Excise Duty|1000.00", "Education Cess|20.00", "|0.00"}, OtherVoucherWindowsTests.Rows(reopened, "grd", 1, 1, 3))
-                                      End Using
+                                      ' A new payment, then Prev: the last one saved comes back.
+                                      CType(f.Controls.Find("btnNew", True).Single(), Button).PerformClick()
+                                      Assert.Equal(New String() {"|0.00"}, OtherVoucherWindowsTests.Rows(f, "grd", 1, 1, 3))
+                                      CType(f.Controls.Find("btnPrev", True).Single(), Button).PerformClick()
+                                      Assert.Equal("PLA Bank", f.Controls.Find("Cbo_PartyLedgerList", True).Single().Text)
+                                      Assert.Equal(New String() {"Basic Excise Duty|1000.00", "Education Cess|20.00", "|0.00"}, OtherVoucherWindowsTests.Rows(f, "grd", 1, 1, 3))
                                   End Sub)
     End Sub
 End Class

@@ -66,8 +66,11 @@ Public Class AutoCompleteCombo
     
     End Sub
 
+    ''' <summary>Selects the first entry the typed text begins; False when none does.</summary>
     Private Function DoAutoComplete() As Boolean
-
+        Dim i As Integer = FindString(Text)
+        If i >= 0 Then SelectedIndex = i
+        Return i >= 0
     End Function
 #End Region
 
