@@ -1,4 +1,4 @@
-''' <summary>
+﻿''' <summary>
 ''' Options dialog for the ledger interest report. The user picks one ledger, and the choice is kept
 ''' in DisplayOptions, which GetObjectToSerialize returns for saving with the report's settings.
 ''' </summary>
@@ -18,6 +18,7 @@ Public Class DlgCRLedgerInterest
             Optional ByVal iUserTabIndex As Integer = 0, _
             Optional ByVal selectControl As Object = Nothing)
 
+        MyBase.New(prop, strWindowID, bFontTab, bChartTab, bDateTab, eTab, iUserTabIndex, selectControl)
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
         DisplayOptions = prop
@@ -26,6 +27,9 @@ Public Class DlgCRLedgerInterest
         Me.TabControlExt2.TabPages.Insert(0, Me.TabPageTitle)
         Me.TabControlExt2.TabPages.Insert(1, Me.TabPageFont)
         Me.TabControlExt2.TabPages.Insert(2, Me.TabPageChart)
+        ' The ledgers whose interest calculation is on.
+        Common.BELMEVEL_Combo(CboLedgerName, "SELECT Name FROM LEDGER WHERE IsInterestOn = 1 ORDER BY Name", "Name")
+        CboLedgerName.Enabled = True
     End Sub
 
     Private Sub frmCustomize_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -227,9 +227,10 @@ Partial Public Class Ledger
 
     Public Property IsInterestOn() As Boolean Implements ILedger.IsInterestOn
         Get
-
+            Return CBool(GetColumnValue("IsInterestOn", False))
         End Get
         Set(ByVal Value As Boolean)
+            SetColumnValue("IsInterestOn", Value)
         End Set
     End Property
 
@@ -1079,14 +1080,21 @@ Partial Public Class Ledger
 
 
     ' Method for accessing sub-table: InterestDetails
+    ' The ledger's own interest rules are the rows whose BillID is the ledger's ID.
     Public Function CreateInterestDetailsRow() As ILedgerInterestDetail Implements ILedger.CreateInterestDetailsRow
-
+        Dim _InterestDetail As New LedgerInterestDetail()
+        _InterestDetail.Row = InterestDetails.itsTable.NewRow
+        _InterestDetail.Row("Include") = False
+        _InterestDetail.View = InterestDetails
+        Return _InterestDetail
     End Function
 
+    <NonSerialized()> Private m_interestDetails As LedgerInterestDetailView
 
     Public ReadOnly Property InterestDetails() As ILedgerInterestDetailView Implements ILedger.InterestDetails
         Get
-
+            If m_interestDetails Is Nothing OrElse m_interestDetails.Owner IsNot Me Then m_interestDetails = New LedgerInterestDetailView(Me)
+            Return m_interestDetails
         End Get
     End Property
 

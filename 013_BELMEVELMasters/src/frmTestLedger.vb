@@ -863,7 +863,16 @@ Partial Public Class frmTestLedger
         ledger.SalesTaxNumber = txtSalesTaxNo.Text
         ledger.BankDetails = txtAcNo.Text
         ledger.DepreciationRate = CDec(Val(txtDepreciation.Text))
+        ledger.IsInterestOn = chkActiveIntCalc.Checked
         ledger.Save()
+        ' The interest settings: the ledger's interest rule holds the rate and the calculation method.
+        If chkActiveIntCalc.Checked OrElse ledger.InterestDetails.itsTable.Rows.Count > 0 Then
+            Dim rule As LedgerInterestDetail
+            If ledger.InterestDetails.itsTable.Rows.Count > 0 Then rule = CType(ledger.InterestDetails.GetEntity(ledger.InterestDetails.itsTable.Rows(0)), LedgerInterestDetail) Else rule = CType(ledger.CreateInterestDetailsRow(), LedgerInterestDetail)
+            rule.InterestRate = Val(txtPercentCalc.Text)
+            If cmbCalcMethod.SelectedValue IsNot Nothing Then rule.Style = CType(CInt(cmbCalcMethod.SelectedValue), eStyle)
+            rule.Save(ledger.ID)
+        End If
         ' The ledger's aliases are the names typed in the alias list.
         Dim db As New DBMisc()
         db.ExecSQLQuery("DELETE FROM AliasLedger WHERE LedgerID = @p0", ledger.ID)
@@ -894,6 +903,13 @@ Partial Public Class frmTestLedger
         txtSalesTaxNo.Text = oLedger.SalesTaxNumber
         txtAcNo.Text = oLedger.BankDetails
         txtDepreciation.Text = If(oLedger.DepreciationRate = 0, "", oLedger.DepreciationRate.ToString("0.##"))
+        chkActiveIntCalc.Checked = oLedger.IsInterestOn
+        txtPercentCalc.Text = ""
+        If oLedger.InterestDetails.itsTable.Rows.Count > 0 Then
+            Dim rule As ILedgerInterestDetail = CType(oLedger.InterestDetails.GetEntity(oLedger.InterestDetails.itsTable.Rows(0)), ILedgerInterestDetail)
+            txtPercentCalc.Text = If(rule.InterestRate = 0, "", rule.InterestRate.ToString("0.##"))
+            cmbCalcMethod.SelectedValue = CInt(rule.Style)
+        End If
         grdAlias.Rows.Clear()
         For Each r As DataRow In New DBMisc().GetDataTableSQL("SELECT Name FROM AliasLedger WHERE LedgerID = @p0 ORDER BY ID", oLedger.ID).Rows
             grdAlias.Rows.Add(r("Name"))

@@ -1806,3 +1806,9 @@ CREATE TABLE VoucherDebitCreditDetails (VoucherDebitCreditDetailsID int IDENTITY
 GO
 CREATE TABLE tTransactionsExcisePosition (tTransactionsExcisePositionID int IDENTITY(1,1) NOT NULL PRIMARY KEY, AccountingAllocationID int NULL, OtherAccountingAllocationID int NULL)
 GO
+
+-- w16d (001 reports R4 interest; 013 ledger screen's interest settings): whether a ledger's interest
+-- calculation is on (013 Ledger.IsInterestOn, frmTestLedger's "Activate interest calculation"); its
+-- rate and method are its LedgerInterestDetail row (BillID = the ledger's ID).
+ALTER TABLE LEDGER ADD IsInterestOn bit NULL
+GO
