@@ -187,10 +187,6 @@ Partial Class DlgCRGroupInterest
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.Name = "DlgCRGroupInterest"
         Me.Text = "Customize - Group Detail Interest"
-        Me.Controls.SetChildIndex(Me.btnCancel, 0)
-        Me.Controls.SetChildIndex(Me.btnOK, 0)
-        Me.Controls.SetChildIndex(Me.cmdApply, 0)
-        Me.Controls.SetChildIndex(Me.btnHelp, 0)
         Me.Controls.SetChildIndex(Me.TabControlExt2, 0)
         CType(Me.TabControlExt2, System.ComponentModel.ISupportInitialize).EndInit()
         Me.TabControlExt2.ResumeLayout(False)

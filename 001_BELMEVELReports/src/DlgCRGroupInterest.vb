@@ -1,4 +1,4 @@
-Imports Nini.Config
+﻿Imports Nini.Config
 Imports Nini.Xml
 
 Imports BELMEVEL.Transaction
@@ -47,10 +47,15 @@ Public Class DlgCRGroupInterest
 		Return sWindowID
 	End Function
 
+	''' <summary>Lists the account groups with the options' group selected.</summary>
 	Public Sub UpdateControls(ByVal prop As Object) Implements IReportCustomizeDialog.UpdateControls
+		DisplayOptions = CType(prop, ParamGroupInterest)
+		cboGroupName.BindDataWithSelect(New DBMisc().GetDataTableSQL("SELECT GroupID, Name FROM [Group] ORDER BY Name").DefaultView, "GroupID", "Name", True)
+		cboGroupName.SelectedValue = DisplayOptions.ParentGroupID
 	End Sub
 
 	Public Sub UpdateReportParameters() Implements IReportCustomizeDialog.UpdateReportParameters
+		If cboGroupName.SelectedValue IsNot Nothing Then DisplayOptions.ParentGroupID = CInt(cboGroupName.SelectedValue)
 	End Sub
 
 	Private Sub FillSortingCombo()

@@ -1,4 +1,4 @@
-Option Explicit On 
+﻿Option Explicit On 
 
 Imports BELMEVEL.Extension
 Imports GridExtensions
@@ -58,8 +58,37 @@ Imports DataReports.DataEntry
        Private Sub Customize()
        End Sub
 
-       Private Sub ShowGrid()
+       Public Sub New()
+           MyBase.New()
+           InitializeComponent()
+       End Sub
 
+       ''' <summary>
+       ''' The ledgers under the options' group (and its sub-groups) whose interest calculation is
+       ''' on: each one's balance at the end of the period and its interest over the period (as the
+       ''' ledger interest report works it); the totals below.
+       ''' </summary>
+       Private Sub ShowGrid()
+           grd.RowCount = 0
+           grd.ColCount = 3
+           grd(0, 1).Text = "Particulars"
+           grd(0, 2).Text = "Closing Balance"
+           grd(0, 3).Text = "Interest"
+           grd.ColWidth(1) = 200
+           cClosingTotal = 0
+           cInterestTotal = 0
+           For Each r As DataRow In New DBMisc().GetDataTableSQL("SELECT ID, Name FROM LEDGER WHERE IsInterestOn = 1 AND ParentID IN (" & GetGroupIDs() & ") ORDER BY Name").Rows
+               Dim ranges As List(Of Object()) = frmLedgerInterest.GetInterestRanges(CInt(r("ID")), DisplayOptions.StartDate, DisplayOptions.EndDate)
+               Dim closing As Decimal = If(ranges.Count = 0, 0D, CDec(ranges.Last()(3)))
+               Dim interest As Decimal = ranges.Sum(Function(x) CDec(x(5)))
+               grd.RowCount += 1
+               grd(grd.RowCount, 1).Text = r("Name").ToString()
+               grd.Float(grd.RowCount, 2) = closing
+               grd.Float(grd.RowCount, 3) = interest
+               cClosingTotal += closing
+               cInterestTotal += interest
+           Next
+           PutGrandTotal()
        End Sub
 
        Private Sub MakeAutoColumn()
@@ -105,7 +134,11 @@ Imports DataReports.DataEntry
        End Sub
 
        Private Sub PutGrandTotal()
-
+           grdGT.ColCount = 3
+           grdGT.RowCount = 1
+           grdGT(0, 1).Text = "Grand Total"
+           grdGT.Float(0, 2) = cClosingTotal
+           grdGT.Float(0, 3) = cInterestTotal
        End Sub
 
        Private Function RoundOff(ByVal dNumber As Decimal, ByVal iRoundType As Integer, ByVal dLimit As Double) As Decimal
@@ -126,8 +159,14 @@ Imports DataReports.DataEntry
        End Sub
 
 
+       ''' <summary>The options' group and the groups under it, as a list of IDs.</summary>
        Private Function GetGroupIDs() As String
-
+           Dim groups As DataTable = New DBMisc().GetDataTableSQL("SELECT GroupID, ParentID FROM [Group]")
+           Dim ids As New List(Of Integer) From {DisplayOptions.ParentGroupID}
+           For i As Integer = 0 To groups.Rows.Count
+               ids.AddRange(groups.Select().Where(Function(g) ids.Contains(CInt(g("ParentID"))) AndAlso Not ids.Contains(CInt(g("GroupID")))).Select(Function(g) CInt(g("GroupID"))).ToArray())
+           Next
+           Return String.Join(",", ids)
        End Function
 
        Private Function GetGroupName() As String
@@ -226,7 +265,7 @@ Imports DataReports.DataEntry
        End Sub
 #Region "Customizable Interface Implemetation"
        Public Sub RefreshReport(ByVal sender As Object) Implements IReportForm.RefreshReport
-
+           UpdateReport()
        End Sub
 
        ''' <summary>
@@ -234,6 +273,7 @@ Imports DataReports.DataEntry
        ''' ByRef, so anything assigned to it reaches the caller.
        ''' </summary>
        Private Sub ShowCustomize(ByVal eTab As eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements ICustomizable.ShowCustomize
+           ShowCustomize_Base(eTab, iUserTabIndex, DisplayOptions, selectControl)
        End Sub
 #End Region
 #Region "Window ID Interface Implementation"
@@ -246,24 +286,31 @@ Imports DataReports.DataEntry
        ''' binds to the Object overload below.
        ''' </summary>
        Public Overloads Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
+           SetParam(New ParamGroupInterest With {.ParentGroupID = Group.ePositonIndex.SundryDebtors, .StartDate = New Date(Today.Year, 1, 1), .EndDate = Today})
        End Sub
        Public Overloads Sub SetParam(ByVal Options As Object) Implements IReportForm.SetParam
+           DisplayOptions = CType(Options, ParamGroupInterest)
+           MyBase.Options = Options
        End Sub
        Public Sub ResizeToFit() Implements IReportForm.ResizeToFit
        End Sub
        Public Sub UpdateReport() Implements IReportForm.UpdateReport
+           ShowGrid()
+           Text = GetReportTitle()
        End Sub
        Public Function GetReportTitle() As String Implements IReportForm.GetReportTitle
-
+           Return "Group Interest"
        End Function
 
        Public Function GetDateRange() As String Implements IReportForm.GetDateRange
+           Return MyBase.GetDateRange()
        End Function
 
        Public Function GetGridMergeOrder() As Boolean() Implements IReportForm.GetGridMergeOrder
        End Function
 
        Public Function GetGrids() As Syncfusion.Windows.Forms.Grid.GridControl() Implements IReportForm.GetGrids
+           Return New Syncfusion.Windows.Forms.Grid.GridControl() {grd, grdGT}
        End Function
 
 #End Region

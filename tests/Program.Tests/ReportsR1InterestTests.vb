@@ -1,7 +1,7 @@
-Imports BELMEVEL
+﻿Imports BELMEVEL
 Imports BELMEVEL.Reports
 
-''' <summary>Report R4, ledger interest, over ReportCo (see ReportsR1Tests for its vouchers).</summary>
+''' <summary>Report R4, ledger and group interest, over ReportCo (see ReportsR1Tests for its vouchers).</summary>
 Partial Public Class ReportsR1Tests
 
     ''' <summary>
@@ -27,6 +27,13 @@ Partial Public Class ReportsR1Tests
                                      End Sub)
                      Assert.Equal(74.67D, Grid(report, "grdGT").Float(0, 9))
                      Assert.Equal("Interest: Mehta Supplies", report.Text)
+                     report = Open("GroupInterest")
+                     Assert.Equal({"Ravi Traders"}, Rows(Grid(report, "grd"), 1))
+                     Customize(main, Sub(dlg)
+                                         Period(dlg, New Date(2026, 11, 1), New Date(2026, 12, 31))
+                                         CType(Field(dlg, "cboGroupName"), BELMEVEL.UI.Controls.AutoCompleteCombo).SelectedValue = db.Query("ReportCo", "SELECT GroupID FROM [Group] WHERE Name = 'Sundry Creditors'").Rows(0)(0)
+                                     End Sub)
+                     Assert.Equal({"Mehta Supplies 4000 74.67"}, Rows(Grid(report, "grd"), 1, 2, 3))
                  End Sub)
     End Sub
 End Class
