@@ -1,4 +1,4 @@
-Partial Class frmLedgerInterest
+﻿Partial Class frmLedgerInterest
 	Inherits BaseReports
 
 	'Windows Form Designer generated code 
@@ -22,6 +22,7 @@ Partial Class frmLedgerInterest
         Me.pnlGridContainer.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.pnlGridContainer.Controls.Add(Me.grd)
         Me.pnlGridContainer.Controls.Add(Me.grdGT)
+        Me.pnlGridContainer.Dock = System.Windows.Forms.DockStyle.Fill
         Me.pnlGridContainer.Location = New System.Drawing.Point(0, 0)
         Me.pnlGridContainer.Name = "pnlGridContainer"
         Me.pnlGridContainer.Size = New System.Drawing.Size(704, 480)
@@ -40,7 +41,7 @@ Partial Class frmLedgerInterest
         Me.grdGT.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.grdGT.Location = New System.Drawing.Point(0, 476)
         Me.grdGT.Name = "grdGT"
-        Me.grdGT.Size = New System.Drawing.Size(700, 0)
+        Me.grdGT.Size = New System.Drawing.Size(700, 24)
         Me.grdGT.TabIndex = 1
         '
         'frmLedgerInterest

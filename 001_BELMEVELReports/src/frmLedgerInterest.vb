@@ -83,6 +83,7 @@ Public Class frmLedgerInterest
             grd(0, h.Key).Text = h.Value
         Next
         grd.ColWidth(1) = 150
+        grd.ColWidth(ECOL.Date_Range) = 180
         Dim ledgerID As Integer = CInt(CheckNullDecimal(New DBMisc().ExecuteQueryReturnField("SELECT ID FROM LEDGER WHERE Name = @p0", DisplayOptions.LedgerName)))
         cTotalInterest = 0
         For Each r As Object() In GetInterestRanges(ledgerID, DisplayOptions.StartDate, DisplayOptions.EndDate)
