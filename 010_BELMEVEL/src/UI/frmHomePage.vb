@@ -198,7 +198,7 @@ Namespace UI
         Private Sub FillRecentVouchersList(ByVal rs As ADODB.Recordset)
             Dim enc = Function(v As Object) System.Net.WebUtility.HtmlEncode(If(IsDBNull(v), "", CStr(v)))
             pageHtml.Append("<h3>Recent Vouchers</h3><table><tr><th>Date</th><th>Voucher</th><th>No.</th><th>Party</th><th>Amount</th></tr>")
-            lblLastEntry.Text = "Last Entry: " & CStr(rs.Fields("EntityType").Value) & " " & CStr(rs.Fields("VoucherNumber").Value)
+            lblLastEntry.Text = "Last Entry: " & If(IsDBNull(rs.Fields("EntityType").Value), "", CStr(rs.Fields("EntityType").Value)) & " " & If(IsDBNull(rs.Fields("VoucherNumber").Value), "", CStr(rs.Fields("VoucherNumber").Value))
             Do While Not rs.EOF
                 pageHtml.Append("<tr><td>" & If(IsDate(rs.Fields("VoucherDate").Value), Format(CDate(rs.Fields("VoucherDate").Value), "dd-MMM-yyyy"), "") & "</td><td>" & enc(rs.Fields("EntityType").Value) & "</td><td>" & enc(rs.Fields("VoucherNumber").Value) &
                                 "</td><td>" & enc(rs.Fields("PartyName").Value) & "</td><td align='right'>" & If(IsNumeric(rs.Fields("Amount").Value), Format(CDec(rs.Fields("Amount").Value), "0.00"), "") & "</td></tr>")
