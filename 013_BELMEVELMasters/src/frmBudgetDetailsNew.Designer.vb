@@ -28,14 +28,14 @@ Partial Class frmBudgetDetailsNew
         Me.lblTitle.Location = New System.Drawing.Point(8, 8)
         Me.lblTitle.Name = "lblTitle"
         Me.lblTitle.Size = New System.Drawing.Size(424, 20)
-        Me.lblTitle.Text = "Budget"
+        Me.lblTitle.Text = ""
         '
         'lblDateRange
         '
         Me.lblDateRange.Location = New System.Drawing.Point(8, 30)
         Me.lblDateRange.Name = "lblDateRange"
         Me.lblDateRange.Size = New System.Drawing.Size(424, 20)
-        Me.lblDateRange.Text = "Period"
+        Me.lblDateRange.Text = ""
         '
         'grdBPD
         '

@@ -38,8 +38,11 @@ Partial Friend Class frmScenario
 			Chk_Include.Checked = False
 			Chk_Exclude.Checked = False
 			Chk_Tracking.Checked = False
-			lst_Include.Items.Clear()
-			lst_Exclude.Items.Clear()
+			For Each lst As CheckedListBox In New CheckedListBox() {lst_Include, lst_Exclude}
+				For i As Integer = 0 To lst.Items.Count - 1
+					lst.SetItemChecked(i, False)
+				Next
+			Next
 		End If
 	End Sub
 #End Region
@@ -47,17 +50,25 @@ Partial Friend Class frmScenario
 #Region "FillIncludeExcludeList"
 	Private Sub FillIncludeExcludeList()
 		' Items show the voucher type name and carry pkPrimaryID as their ID, in pkPrimaryID
-		' order. For an unsaved scenario (ID -1) no mapping rows match, so both lists come
-		' back empty.
+		' order; those the scenario includes (excludes) are checked. For an unsaved scenario
+		' (ID -1) no mapping rows match, so none is checked.
 		FillList(lst_Include, "Select tblPrimaryVoucherType.Primary_VoucherType,tblScenario_Include.pkPrimaryID from tblPrimaryVoucherType,tblScenario_Include	where tblPrimaryVoucherType.PkPrimaryID=tblScenario_Include.PkPrimaryID and fkScenarioID = " & scenario.ID & " order by tblPrimaryVoucherType.PkPrimaryID", "Primary_VoucherType", "pkPrimaryID")
 		FillList(lst_Exclude, "Select tblPrimaryVoucherType.Primary_VoucherType,tblScenario_Exclude.pkPrimaryID from tblPrimaryVoucherType,tblScenario_Exclude	where tblPrimaryVoucherType.PkPrimaryID=tblScenario_Exclude.PkPrimaryID and fkScenarioID = " & scenario.ID & " order by tblPrimaryVoucherType.PkPrimaryID", "Primary_VoucherType", "pkPrimaryID")
 	End Sub
 
-	''' <summary>Fills a list with the rows of sql: each item shows displayMember and carries valueMember as its ID.</summary>
-	Private Sub FillList(ByVal lst As ListBox, ByVal sql As String, ByVal displayMember As String, ByVal valueMember As String)
+	''' <summary>
+	''' Lists the primary voucher types of the statutory unit in lst (each item shows its name and
+	''' carries its pkPrimaryID as its ID) and checks those among the rows of sql (valueMember).
+	''' </summary>
+	Private Sub FillList(ByVal lst As CheckedListBox, ByVal sql As String, ByVal displayMember As String, ByVal valueMember As String)
 		lst.Items.Clear()
+		For Each dr As DataRow In ConWin.GetDataTable("SELECT Primary_VoucherType, PkPrimaryID FROM tblPrimaryVoucherType WHERE fkStatutoryID = " & ConWin.GetConnectionInfo.ActiveStatutoryUnit.StatutoryID & " ORDER BY PkPrimaryID").Rows
+			lst.Items.Add(New ListBoxItem(CStr(dr("Primary_VoucherType")), CInt(dr("PkPrimaryID"))))
+		Next
 		For Each dr As DataRow In ConWin.GetDataTable(sql).Rows
-			lst.Items.Add(New ListBoxItem(CStr(dr(displayMember)), CInt(dr(valueMember))))
+			For i As Integer = 0 To lst.Items.Count - 1
+				If CType(lst.Items(i), ListBoxItem).ID = CInt(dr(valueMember)) Then lst.SetItemChecked(i, True)
+			Next
 		Next
 	End Sub
 #End Region
@@ -98,6 +109,11 @@ Partial Friend Class frmScenario
 	Private Sub frmScenario_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		scenario = TPPIAPI.Factory.CreateScenario(-1)
 		FillIncludeExcludeList()
+		' The saved scenarios are picked for altering in the under-view list (the base screen's name strip).
+		MyBase.txtName.Visible = False
+		pnlMasterName.Visible = True
+		FillUnderviewCombo()
+		ToggleCreateMode(False)
 	End Sub
 
 	Private Sub FeaturesChanged() Implements ITrackFeatures.FeaturesChanged
@@ -234,8 +250,8 @@ Partial Friend Class frmScenario
 		Dim strDelete_Include As String = "Delete * from tblScenario_Include Where fkScenarioId = " & Me.cmbUnderView.SelectedValue
 		ConWin.ExecuteQuery(strDelete_Include)
 
-		For i = 0 To lst_Include.Items.Count - 1
-			Dim IncludeListItem As ListBoxItem = CType(lst_Include.Items(i), ListBoxItem)
+		For i = 0 To lst_Include.CheckedItems.Count - 1
+			Dim IncludeListItem As ListBoxItem = CType(lst_Include.CheckedItems(i), ListBoxItem)
 			Dim strQry As String = "Select * from tblScenario_Include where fkPrimaryID = " & IncludeListItem.ID & " AND fkScenarioID =" & Me.cmbUnderView.SelectedValue
 			If ConWin.RecordExists(strQry) = False Then
 				strQry = "Insert into tblScenario_Include (fkPrimaryID,fkScenarioID) values (" & IncludeListItem.ID & "," & Me.cmbUnderView.SelectedValue & ")"
@@ -246,8 +262,8 @@ Partial Friend Class frmScenario
 		Dim strDelete_Exclude As String = "Delete * from tblScenario_Exclude Where fkScenarioId = " & Me.cmbUnderView.SelectedValue
 		ConWin.ExecuteQuery(strDelete_Exclude)
 
-		For i = 0 To lst_Exclude.Items.Count - 1
-			Dim ExcludeListItem As ListBoxItem = CType(lst_Exclude.Items(i), ListBoxItem)
+		For i = 0 To lst_Exclude.CheckedItems.Count - 1
+			Dim ExcludeListItem As ListBoxItem = CType(lst_Exclude.CheckedItems(i), ListBoxItem)
 
 			Dim strQry As String = "Select * from tblScenario_Exclude where fkPrimaryID = " & ExcludeListItem.ID & " AND fkScenarioID =" & Me.cmbUnderView.SelectedValue
 			If ConWin.RecordExists(strQry) = False Then
@@ -323,8 +339,8 @@ Partial Friend Class frmScenario
 		' being inserted twice.
 		ConWin.ExecuteQuery(strDelete_Include)
 
-		For i = 0 To lst_Include.Items.Count - 1
-			Dim IncludeListItem As ListBoxItem = CType(lst_Include.Items(i), ListBoxItem)
+		For i = 0 To lst_Include.CheckedItems.Count - 1
+			Dim IncludeListItem As ListBoxItem = CType(lst_Include.CheckedItems(i), ListBoxItem)
 			Dim strQry As String = "Select * from tblScenario_Include where fkPrimaryID = " & IncludeListItem.ID & " AND fkScenarioID =" & scenario.ID
 			If ConWin.RecordExists(strQry) = False Then
 				strQry = "Insert into tblScenario_Include (fkPrimaryID,fkScenarioID) values (" & IncludeListItem.ID & "," & scenario.ID & ")"
@@ -338,8 +354,8 @@ Partial Friend Class frmScenario
 		' insert each listed type once.
 		ConWin.ExecuteQuery(strDelete_Exclude)
 
-		For i = 0 To lst_Exclude.Items.Count - 1
-			Dim ExcludeListItem As ListBoxItem = CType(lst_Exclude.Items(i), ListBoxItem)
+		For i = 0 To lst_Exclude.CheckedItems.Count - 1
+			Dim ExcludeListItem As ListBoxItem = CType(lst_Exclude.CheckedItems(i), ListBoxItem)
 
 			Dim strQry As String = "Select * from tblScenario_Exclude where fkPrimaryID = " & ExcludeListItem.ID & " AND fkScenarioID =" & scenario.ID
 			If ConWin.RecordExists(strQry) = False Then

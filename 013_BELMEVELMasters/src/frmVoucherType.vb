@@ -82,6 +82,7 @@ Public Class frmVoucherType
         controlToFocus = cmbType
         buttonSavePressed = False
         txtAbbreviation.Visible = False 'Abbreviation has been permanently Hided
+        lblAbbreviation.Visible = False
         StoreForm = New Hashtable
         'To add GridView instead of DataGrid
         InitalizeClassGrid()

@@ -67,7 +67,6 @@ Public Class InventoryMastersTests
 
     <Fact>
     Public Sub ScenarioScreenSavesAScenarioWithItsIncludedVoucherTypes()
-        db.Execute("HomeCo", "INSERT INTO tblPrimaryVoucherType (Primary_VoucherType, fkStatutoryID) VALUES ('Receipt', 1)")
         Dim receiptID As Integer = CInt(db.Query("HomeCo", "SELECT PkPrimaryID FROM tblPrimaryVoucherType WHERE Primary_VoucherType = 'Receipt'").Rows(0)(0))
         Dim main As MDIMain = MDIMain.DefInstance
         Dim shown As New List(Of String)
@@ -76,7 +75,7 @@ Public Class InventoryMastersTests
             Dim screen As Form = Open(main, WID.Masters.Accounts.Scenarios, shown)
             Assert.Empty(shown)
             CType(Field(screen, "txt_Name"), Control).Text = "Plan 2027"
-            CType(Field(screen, "lst_Include"), ListBox).Items.Add(New BELMEVEL.Masters.ListBoxItem("Receipt", receiptID))
+            CType(Field(screen, "lst_Include"), CheckedListBox).Items.Add(New BELMEVEL.Masters.ListBoxItem("Receipt", receiptID), True)
             Press(screen, Keys.Control Or Keys.A)
             Dim saved As DataTable = db.Query("HomeCo", "SELECT PkScenarioID FROM tblScenario WHERE Name = 'Plan 2027'")
             Assert.Equal(1, saved.Rows.Count)

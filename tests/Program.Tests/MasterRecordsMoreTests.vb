@@ -123,4 +123,28 @@ Public Class MasterRecordsMoreTests
                 Assert.Equal(0, level().Count)
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ScenarioListsThePrimaryVoucherTypesAndKeepsThoseChecked()
+        MasterRecordsTests.OnMaster(WID.Masters.Accounts.Scenarios,
+            Sub(f)
+                Dim include As CheckedListBox = CType(Field(f, "lst_Include"), CheckedListBox)
+                Dim exclude As CheckedListBox = CType(Field(f, "lst_Exclude"), CheckedListBox)
+                Dim names As Func(Of CheckedListBox, String()) = Function(l) l.Items.Cast(Of Object)().Select(Function(i) i.ToString()).ToArray()
+                Assert.Contains("Sales Order", names(include))
+                Assert.Equal(names(include), names(exclude))
+                Press(f, Keys.Alt Or Keys.C)
+                CType(Field(f, "txt_Name"), Control).Text = "Orders Only"
+                include.SetItemChecked(Array.IndexOf(names(include), "Sales Order"), True)
+                include.SetItemChecked(Array.IndexOf(names(include), "Purchase Order"), True)
+                Press(f, Keys.Control Or Keys.A)
+                Assert.Equal({"Purchase Order", "Sales Order"}, db.Query("HomeCo", "SELECT Primary_VoucherType FROM tblPrimaryVoucherType WHERE PkPrimaryID IN (SELECT fkPrimaryID FROM tblScenario_Include WHERE fkScenarioID IN (SELECT PkScenarioID FROM tblScenario WHERE Name = 'Orders Only')) ORDER BY Primary_VoucherType").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray())
+                Assert.Empty(include.CheckedItems)
+                Press(f, Keys.Alt Or Keys.C)
+                CType(Field(f, "txt_Name"), Control).Text = "Other Plan"
+                Press(f, Keys.Control Or Keys.A)
+                CType(Field(f, "cmbUnderView"), ComboBox).SelectedIndex = CType(Field(f, "cmbUnderView"), ComboBox).FindStringExact("Orders Only")
+                Assert.Equal({"Purchase Order", "Sales Order"}, include.CheckedItems.Cast(Of Object)().Select(Function(i) i.ToString()).OrderBy(Function(n) n).ToArray())
+            End Sub)
+    End Sub
 End Class

@@ -1701,3 +1701,13 @@ CREATE TABLE tblReorderLevel (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, ItemID 
 GO
 INSERT INTO [Period] (Per_PeriodName) VALUES ('Days'), ('Months'), ('Weeks'), ('Years')
 GO
+-- w12b: a scenario's voucher types are written as fkPrimaryID and read back as pkPrimaryID (013 frmScenario
+-- InternalSave, FillIncludeExcludeList): the one value under both names.
+ALTER TABLE tblScenario_Include DROP COLUMN pkPrimaryID
+GO
+ALTER TABLE tblScenario_Include ADD pkPrimaryID AS CAST(fkPrimaryID AS int)
+GO
+ALTER TABLE tblScenario_Exclude DROP COLUMN pkPrimaryID
+GO
+ALTER TABLE tblScenario_Exclude ADD pkPrimaryID AS CAST(fkPrimaryID AS int)
+GO

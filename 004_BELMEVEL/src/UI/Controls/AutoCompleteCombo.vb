@@ -56,7 +56,9 @@ Public Class AutoCompleteCombo
 
     End Sub
 
+    ''' <summary>A name typed in full chooses its entry, as picking it from the list does.</summary>
     Private Sub AutoCompleteCombo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        If Focused Then DoAutoComplete()
     End Sub
 
     Private Sub AutoCompleteCombo_ProcessTabKey(ByVal forward As Boolean)
@@ -66,8 +68,12 @@ Public Class AutoCompleteCombo
     
     End Sub
 
+    ''' <summary>Selects the entry whose text is the text typed; False when there is none.</summary>
     Private Function DoAutoComplete() As Boolean
-
+        Dim i As Integer = FindStringExact(Me.Text)
+        If i < 0 Then Return False
+        If SelectedIndex <> i Then SelectedIndex = i
+        Return True
     End Function
 #End Region
 
