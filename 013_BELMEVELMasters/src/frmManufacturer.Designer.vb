@@ -190,7 +190,7 @@ Partial Class frmManufacturer
         Me.Icon = Global.BELMEVEL.Masters.My.Resources.Resources.BELMEVEL
         Me.Margin = New System.Windows.Forms.Padding(2, 2, 2, 2)
         Me.Name = "frmManufacturer"
-        Me.Text = "Packing Type"
+        Me.Text = "Manufacturer"
         CType(Me.ErrorProvider1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Panel2.ResumeLayout(False)
         Me.TableLayoutPanel1.ResumeLayout(False)
