@@ -212,6 +212,8 @@ Public MustInherit Class BaseView
                 da.SelectCommand.Transaction = MasterTransaction.Transaction
                 Using cb As New SqlClient.SqlCommandBuilder(da)
                     cb.QuotePrefix = "[" : cb.QuoteSuffix = "]"
+                    ' Rows are found by their key: a computed column (a ledger's "Name Of Ledger") keeps its old value in the row after an update.
+                    cb.ConflictOption = ConflictOption.OverwriteChanges
                     da.InsertCommand = CType(cb.GetInsertCommand().Clone(), SqlClient.SqlCommand)
                     ' A new record reads its row back, so it takes the key the table gave it.
                     If Not String.IsNullOrEmpty(PrimaryKeyFieldName) Then da.InsertCommand.CommandText &= "; SELECT * FROM [" & TableName & "] WHERE [" & PrimaryKeyFieldName & "] = SCOPE_IDENTITY()" : da.InsertCommand.UpdatedRowSource = UpdateRowSource.FirstReturnedRecord
