@@ -274,7 +274,8 @@ Public Class frmMachineDefinition
         AddHandler cboVendor.RequestRefresh, AddressOf FillVendor
         AddHandler cboWarranty.RequestRefresh, AddressOf FillWarranty
         AddHandler cboLocation.RequestRefresh, AddressOf FillLocation
-
+        ' The screen starts on a new machine (the domain object InternalSave reads).
+        CreateNew()
     End Sub
 
     Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)

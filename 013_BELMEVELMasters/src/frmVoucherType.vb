@@ -513,7 +513,7 @@ Public Class frmVoucherType
         bRet = clsMasters.SaveVoucherType(entityVoucherType, iVoucherId, dsMaster)
 
         If bRet = True Then
-            If nMode = EnumFormMode.CreateNewMode Then    'voucherId
+            If nMode = EnumFormMode.CreateNewMode OrElse iVoucherId <= 0 Then    'voucherId (a screen opened from the gallery starts with none)
                 ID = entityVoucherType.ItemId
                 AddCreatedMaster("Voucher Type")
                 isCalledFromDataEntry = True

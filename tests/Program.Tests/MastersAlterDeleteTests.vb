@@ -41,4 +41,65 @@ Public Class MastersAlterDeleteTests
             End Sub)
         Assert.Equal(0, db.Query("HomeCo", "SELECT ID FROM LEDGER WHERE ID = " & id).Rows.Count)
     End Sub
+
+    ''' <summary>
+    ''' On the master of sWID as the gallery opens it (no Alt+C): name "X A" typed in nameBox, Ctrl+A; renamed
+    ''' twice, Ctrl+A each (the same row); Alt+D (no row left). X is the screen's class.
+    ''' </summary>
+    Private Sub SaveAlterTwiceDelete(ByVal sWID As String, ByVal nameBox As String, ByVal table As String, ByVal key As String, Optional ByVal nameColumn As String = "Name", Optional ByVal fill As Action(Of Form) = Nothing)
+        Dim named As Func(Of String, DataRowCollection) = Function(n) db.Query("HomeCo", "SELECT " & nameColumn & " FROM " & table & " WHERE " & nameColumn & " LIKE '" & n & "%'").Rows
+        MasterRecordsTests.OnMaster(sWID,
+            Sub(f)
+                Dim x As String = f.GetType().Name
+                Dim name As Control = CType(Field(f, nameBox), Control)
+                Dim [step] As String = "create"
+                Try
+                    name.Text = x & " A"
+                    If fill IsNot Nothing Then fill(f)
+                    PressYes(f, Keys.Control Or Keys.A)
+                    Assert.Equal(1, named(x & " A").Count)
+                    For Each [step] In New String() {" A1", " A2"}
+                        name.Text = x & [step]
+                        PressYes(f, Keys.Control Or Keys.A)
+                        Assert.Equal(x & [step], CStr(named(x & " A").Cast(Of DataRow)().Single()(0)))
+                    Next
+                    [step] = "delete"
+                    PressYes(f, Keys.Alt Or Keys.D)
+                    Assert.Equal(0, named(x & " A").Count)
+                Catch ex As Exception
+                    Throw New Exception(x & " " & [step] & ": " & ex.Message, ex)
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MastersOpenedFromTheGallerySaveAlterTwiceAndDelete()
+        Dim describe As Action(Of Form) = Sub(f) CType(Field(f, "txtDescription"), Control).Text = "described"
+        Dim failed As New List(Of String)
+        For Each run As Action In New Action() {
+            Sub() SaveAlterTwiceDelete(WID.Masters.Accounts.Ledger, "txtName", "LEDGER", "ID"),
+            Sub() SaveAlterTwiceDelete(WID.Masters.Inventory.StockItems, "txtName", "tblStockItem", "ID"),
+            Sub() SaveAlterTwiceDelete(WID.Masters.Accounts.Project, "txtName", "Project", "ID"),
+            Sub() SaveAlterTwiceDelete(WID.Masters.Statutory.TCSNatureOfGoods, "txtName", "NatureOfGoods", "ID"),
+            Sub() SaveAlterTwiceDelete(WID.Masters.Statutory.DeducteeTypes, "txtName", "DeducteeType", "ID"),
+            Sub() SaveAlterTwiceDelete(WID.Masters.Inventory.ItemAttributes, "txtName", "ItemAttribute", "ItemAttributeID"),
+            Sub() SaveAlterTwiceDelete(WID.Masters.Accounts.VoucherTypes, "txtName", "VoucherType", "VoucherType_Id"),
+            Sub() SaveAlterTwiceDelete(WID.Masters.Accounts.Currencies, "txtCurrencySymbol", "tblCurrency", "Currency_ID", "Currency_Name"),
+            Sub() SaveAlterTwiceDelete(WID.Masters.Inventory.DiscountScheme, "txtName", "DiscountScheme", "DiscountSchemeID"),
+            Sub() SaveAlterTwiceDelete(WID.Masters.Inventory.Brand, "txtBrand", "tblBrand", "ID", fill:=describe),
+            Sub() SaveAlterTwiceDelete(WID.Masters.Inventory.Manufacturer, "txtManufacturer", "tblManufacturer", "ID", fill:=describe),
+            Sub() SaveAlterTwiceDelete(WID.Masters.Inventory.ExciseTypeOfDuty, "txtExciseTypeOfDuty", "tblExciseTypeOfDuty", "ID", fill:=describe),
+            Sub() SaveAlterTwiceDelete(WID.Masters.POS.Tender, "txtName", "tblTender", "ID"),
+            Sub() SaveAlterTwiceDelete(WID.Masters.ManufacturingProcess.MachineDefinition, "txtMachineDefinition", "MACHINE_DEFINITION", "MACHINE_DEFINITION_ID", "MACHINE_DEFINITION"),
+            Sub() SaveAlterTwiceDelete(WID.Masters.ManufacturingProcess.WorkCenter, "txtWorkCenter", "WorkCenter", "ID"),
+            Sub() SaveAlterTwiceDelete(WID.Masters.ManufacturingProcess.Sequence, "txtSequenceNumber", "[Sequence]", "ID", "SequenceNumber"),
+            Sub() SaveAlterTwiceDelete(WID.Masters.LCManagement.LCMaster, "txtName", "tblLCMaster", "iLCMasterId", "LCName")}
+            Try
+                run()
+            Catch ex As Exception
+                failed.Add(ex.Message)
+            End Try
+        Next
+        Assert.True(failed.Count = 0, String.Join(vbLf, failed))
+    End Sub
 End Class
