@@ -23,6 +23,12 @@ Partial Public Class frmProjects
         FillParentProjects()
         FillStatus()
         prj = DAL.primeData.CreateProject
+        ' Saved projects are picked for altering in the under-view list (the base screen's name strip);
+        ' the Under list is the parent project.
+        MyBase.txtName.Visible = False
+        pnlMasterName.Visible = True
+        lblParentProject.Visible = False
+        FillProjects()
     End Sub
 
     Private Sub frmProject_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
@@ -46,6 +52,8 @@ Partial Public Class frmProjects
             ' The new project is saved by the next save, once its fields are filled in.
             txtName.Text = ""
             txtDescription.Text = ""
+            cmbUnder.EditValue = Nothing
+            cmbStatus.EditValue = Nothing
 
             '.....setting value null ...............
             Me.dtStartDate.Value = Nothing
@@ -53,6 +61,7 @@ Partial Public Class frmProjects
             Me.dtProjectedDate.Value = Nothing
             ' The parent list is refilled after the save above.
             FillParentProjects()
+            FillProjects()
             '.....ends.........
         End If
 
@@ -146,6 +155,7 @@ Partial Public Class frmProjects
     Private Sub DoPostSaveWork()
         LastSavedRecordID = prj.PrimaryKey
         FillParentProjects()
+        FillProjects(prj.PrimaryKey)
     End Sub
 
     Private Function InternalSaveAs(ByVal newName As String) As Boolean
@@ -165,7 +175,21 @@ Partial Public Class frmProjects
 
     Private Sub cmbUnder_SelectedValueChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
     End Sub
-    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    ''' <summary>A project picked in the under-view list is shown for altering.</summary>
+    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbUnderView.SelectedIndexChanged
+        If mLoadingData OrElse cmbUnderView.SelectedIndex < 0 OrElse Not IsNumeric(cmbUnderView.SelectedValue) Then Return
+        Dim picked As IProject = DAL.primeData.GetProject(CInt(cmbUnderView.SelectedValue))
+        If picked Is Nothing Then Return
+        prj = picked
+        txtName.Text = prj.Name
+        txtDescription.Text = prj.Description
+        cmbUnder.EditValue = If(prj.UnderId > 0, CObj(prj.UnderId), Nothing)
+        cmbStatus.EditValue = If(prj.StatusId > 0, CObj(prj.StatusId), Nothing)
+        dtStartDate.Value = prj.EstimatedStartDate
+        dtProjectedDate.Value = prj.EstimatedCompletionDate
+        dtEndDate.Value = prj.EstimatedEndDate
+        ModeCA = eSaveModeType.Alter
+        IsAddMode = False
     End Sub
 
     Private Sub cmbUnder_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cmbUnder.KeyDown
@@ -226,19 +250,24 @@ Partial Public Class frmProjects
         SetMaxAndMinOfDateControls()
     End Sub
 
+    ''' <summary>Lists the saved projects in the Under list, keeping its choice (or choosing ID).</summary>
     Private Sub FillParentProjects(Optional ByVal ID As Integer = -1)
-
-
+        Dim keep As Object = cmbUnder.EditValue
+        cmbUnder.Fill(ConWin.GetDataTable("SELECT ID, Name FROM Project ORDER BY Name"), "Name", "")
+        cmbUnder.EditValue = If(ID > 0, ID, If(Utils.iMyReal(keep) > 0, keep, Nothing))
     End Sub
 
+    ''' <summary>Lists the saved projects in the under-view list, with ID (if any) chosen.</summary>
     Private Sub FillProjects(Optional ByVal ID As Integer = -1)
-
+        mLoadingData = True
+        FillUnderViewCombo("SELECT ID, Name FROM Project ORDER BY Name", "Name", "ID")
+        If ID > 0 Then cmbUnderView.SelectedValue = ID Else cmbUnderView.SelectedIndex = -1
+        mLoadingData = False
     End Sub
 
-
+    ''' <summary>Lists the project statuses in the Status list.</summary>
     Private Sub FillStatus()
-
-
+        cmbStatus.Fill(DAL.primeData.GetAllProjectStatusDS().Tables(0), "Status", "")
     End Sub
 
     Protected Overrides Sub RefreshChild()

@@ -11,6 +11,11 @@ Namespace DAL
             Return projects.CreateProject()
         End Function
 
+        ''' <summary>The saved project of key id, read afresh from the company (Nothing when there is none).</summary>
+        Public Function GetProject(ByVal id As Integer) As BELMEVEL.IProject
+            Return CType(New BELMEVEL.Masters.ProjectView().GetByPrimaryKey(id), BELMEVEL.IProject)
+        End Function
+
         Public Sub SaveProject(ByVal prj As BELMEVEL.IProject)
             prj.Save()
         End Sub

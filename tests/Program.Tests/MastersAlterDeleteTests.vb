@@ -102,4 +102,27 @@ Public Class MastersAlterDeleteTests
         Next
         Assert.True(failed.Count = 0, String.Join(vbLf, failed))
     End Sub
+
+    <Fact>
+    Public Sub ProjectPickedInItsListIsAlteredUnderAParentWithAStatus()
+        db.Execute("HomeCo", "INSERT INTO Project (Name, UnderID, StatusID) VALUES ('Site A', 0, 0)")
+        db.Execute("HomeCo", "INSERT INTO Project (Name, UnderID, StatusID) VALUES ('Site B', 0, 0)")
+        db.Execute("HomeCo", "INSERT INTO ProjectStatus (Status) VALUES ('Running')")
+        Dim idOf As Func(Of String, Integer) = Function(sql) CInt(db.Query("HomeCo", sql).Rows(0)(0))
+        Dim a As Integer = idOf("SELECT ID FROM Project WHERE Name = 'Site A'")
+        Dim b As Integer = idOf("SELECT ID FROM Project WHERE Name = 'Site B'")
+        Dim running As Integer = idOf("SELECT ID FROM ProjectStatus WHERE Status = 'Running'")
+        MasterRecordsTests.OnMaster(WID.Masters.Accounts.Project,
+            Sub(f)
+                CType(Field(f, "cmbUnderView"), ComboBox).SelectedValue = b
+                Dim name As Control = CType(Field(f, "txtName"), Control)
+                Assert.Equal("Site B", name.Text)
+                name.Text = "Site B Annex"
+                CType(Field(f, "cmbUnder"), ComboBox).SelectedValue = a
+                CType(Field(f, "cmbStatus"), ComboBox).SelectedValue = running
+                Press(f, Keys.Control Or Keys.A)
+            End Sub)
+        Dim row As DataRow = db.Query("HomeCo", "SELECT Name, UnderID, StatusID FROM Project WHERE ID = " & b).Rows(0)
+        Assert.Equal({"Site B Annex", CStr(a), CStr(running)}, {CStr(row(0)), CStr(row(1)), CStr(row(2))})
+    End Sub
 End Class
