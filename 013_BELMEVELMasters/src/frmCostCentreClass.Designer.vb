@@ -68,6 +68,7 @@ Partial Class frmCostCentreClass
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "frmCostCentreClass"
+        Me.Text = "Cost Centre Class"
         Me.ShowInTaskbar = False
         Me.Controls.SetChildIndex(Me.Panel1, 0)
         Me.Controls.SetChildIndex(Me.txtCCClassName, 0)

@@ -410,7 +410,6 @@ Partial Class frmMachineDefinition
 		Me.txtMaintenanceOperatingCost.MaxLength = 255
 		Me.txtMaintenanceOperatingCost.Multiline = True
 		Me.txtMaintenanceOperatingCost.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-		Me.TableLayoutPanel1.SetColumnSpan(Me.txtMaintenanceOperatingCost, 2)
 		Me.txtMaintenanceOperatingCost.DataType = Landevel.UI.xptextbox.TextBoxDataType.Numeric
 		Me.txtMaintenanceOperatingCost.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
 		Me.txtMaintenanceOperatingCost.Location = New System.Drawing.Point(150, 148)
@@ -421,7 +420,6 @@ Partial Class frmMachineDefinition
 		'
 		'cboMaintenanceOpertingCostPer
 		'
-		Me.TableLayoutPanel1.SetColumnSpan(Me.cboMaintenanceOpertingCostPer, 2)
 		Me.cboMaintenanceOpertingCostPer.DataSource = Nothing
 		Me.cboMaintenanceOpertingCostPer.DisplayMember = Nothing
 		Me.cboMaintenanceOpertingCostPer.FormatString = ""
@@ -477,7 +475,6 @@ Partial Class frmMachineDefinition
 		Me.txtMaintenancePieceCost.MaxLength = 255
 		Me.txtMaintenancePieceCost.Multiline = True
 		Me.txtMaintenancePieceCost.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-		Me.TableLayoutPanel1.SetColumnSpan(Me.txtMaintenancePieceCost, 2)
 		Me.txtMaintenancePieceCost.DataType = Landevel.UI.xptextbox.TextBoxDataType.Numeric
 		Me.txtMaintenancePieceCost.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
 		Me.txtMaintenancePieceCost.Location = New System.Drawing.Point(150, 227)
@@ -753,60 +750,44 @@ Partial Class frmMachineDefinition
 		'TableLayoutPanel1
 		'
 		Me.TableLayoutPanel1.BackColor = System.Drawing.Color.Transparent
-		Me.TableLayoutPanel1.ColumnCount = 2
+		' Each row: a label, its field and (for a cost) the period it is per.
+		Me.TableLayoutPanel1.ColumnCount = 3
 		Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 147.0!))
+		Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.AutoSize))
 		Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
 		Me.TableLayoutPanel1.CellBorderStyle = System.Windows.Forms.TableLayoutPanelCellBorderStyle.None
-		Me.TableLayoutPanel1.Controls.Add(Me.lblMaintenanceVariableOverheadEffectiveDate, 0, 17)
-		Me.TableLayoutPanel1.Controls.Add(Me.dtMaintenanceVariableOverheadEffectiveDate, 1, 18)
-		Me.TableLayoutPanel1.Controls.Add(Me.pnlMaintenanceFixedOverhead, 1, 8)
-		Me.TableLayoutPanel1.Controls.Add(Me.pnlMaintenanceVariableOverhead, 1, 14)
-		Me.TableLayoutPanel1.Controls.Add(Me.lblMaintenanceVariableOverheadValue, 1, 15)
-		Me.TableLayoutPanel1.Controls.Add(Me.txtMaintenanceVariableOverheadValue, 1, 16)
-		Me.TableLayoutPanel1.Controls.Add(Me.lblMaintenancePieceCostEffectiveDate, 0, 11)
-		Me.TableLayoutPanel1.Controls.Add(Me.txtMaintenancePieceCost, 1, 10)
-		Me.TableLayoutPanel1.Controls.Add(Me.dtMaintenanceFixedOverheadEffectiveDate, 1, 13)
-		Me.TableLayoutPanel1.Controls.Add(Me.lblMaintenanceVariableOverhead, 0, 14)
-		Me.TableLayoutPanel1.Controls.Add(Me.cboMaintenanceVariableOverheadValuePer, 1, 16)
-		Me.TableLayoutPanel1.Controls.Add(Me.lblMaintenanceOperatingCostEffectiveDate, 0, 5)
-		Me.TableLayoutPanel1.Controls.Add(Me.lblMaintenanceFixedOverheadEffectiveDate, 0, 12)
-		Me.TableLayoutPanel1.Controls.Add(Me.lblMaintenancePieceCost, 0, 9)
-		Me.TableLayoutPanel1.Controls.Add(Me.dtMaintenancePieceCostEffectiveDate, 1, 12)
-		Me.TableLayoutPanel1.Controls.Add(Me.txtMaintenanceOperatingCost, 1, 4)
-		Me.TableLayoutPanel1.Controls.Add(Me.cboMaintenanceFixedOverheadValuePer, 1, 9)
-		Me.TableLayoutPanel1.Controls.Add(Me.cboMaintenanceOpertingCostPer, 1, 4)
-		Me.TableLayoutPanel1.Controls.Add(Me.lblMaintenanceOperatingCost, 0, 3)
 		Me.TableLayoutPanel1.Controls.Add(Me.lblMaintenanceProcedure, 0, 0)
-		Me.TableLayoutPanel1.Controls.Add(Me.lblMaintenanceFixedOverhead, 0, 8)
-		Me.TableLayoutPanel1.Controls.Add(Me.txtMaintenanceFixedOverheadValue, 1, 9)
-		Me.TableLayoutPanel1.Controls.Add(Me.dtMaintenanceOperatingCostEffectiveDate, 1, 5)
 		Me.TableLayoutPanel1.Controls.Add(Me.txtMaintenanceProcedure, 1, 0)
+		Me.TableLayoutPanel1.Controls.Add(Me.lblMaintenanceOperatingCost, 0, 1)
+		Me.TableLayoutPanel1.Controls.Add(Me.txtMaintenanceOperatingCost, 1, 1)
+		Me.TableLayoutPanel1.Controls.Add(Me.cboMaintenanceOpertingCostPer, 2, 1)
+		Me.TableLayoutPanel1.Controls.Add(Me.lblMaintenanceOperatingCostEffectiveDate, 0, 2)
+		Me.TableLayoutPanel1.Controls.Add(Me.dtMaintenanceOperatingCostEffectiveDate, 1, 2)
+		Me.TableLayoutPanel1.Controls.Add(Me.lblMaintenancePieceCost, 0, 3)
+		Me.TableLayoutPanel1.Controls.Add(Me.txtMaintenancePieceCost, 1, 3)
+		Me.TableLayoutPanel1.Controls.Add(Me.lblMaintenancePieceCostEffectiveDate, 0, 4)
+		Me.TableLayoutPanel1.Controls.Add(Me.dtMaintenancePieceCostEffectiveDate, 1, 4)
+		Me.TableLayoutPanel1.Controls.Add(Me.lblMaintenanceFixedOverhead, 0, 5)
+		Me.TableLayoutPanel1.Controls.Add(Me.pnlMaintenanceFixedOverhead, 1, 5)
+		Me.TableLayoutPanel1.Controls.Add(Me.lblMaintenanceFixedOverheadValue, 0, 6)
+		Me.TableLayoutPanel1.Controls.Add(Me.txtMaintenanceFixedOverheadValue, 1, 6)
+		Me.TableLayoutPanel1.Controls.Add(Me.cboMaintenanceFixedOverheadValuePer, 2, 6)
+		Me.TableLayoutPanel1.Controls.Add(Me.lblMaintenanceFixedOverheadEffectiveDate, 0, 7)
+		Me.TableLayoutPanel1.Controls.Add(Me.dtMaintenanceFixedOverheadEffectiveDate, 1, 7)
+		Me.TableLayoutPanel1.Controls.Add(Me.lblMaintenanceVariableOverhead, 0, 8)
+		Me.TableLayoutPanel1.Controls.Add(Me.pnlMaintenanceVariableOverhead, 1, 8)
+		Me.TableLayoutPanel1.Controls.Add(Me.lblMaintenanceVariableOverheadValue, 0, 9)
+		Me.TableLayoutPanel1.Controls.Add(Me.txtMaintenanceVariableOverheadValue, 1, 9)
+		Me.TableLayoutPanel1.Controls.Add(Me.cboMaintenanceVariableOverheadValuePer, 2, 9)
+		Me.TableLayoutPanel1.Controls.Add(Me.lblMaintenanceVariableOverheadEffectiveDate, 0, 10)
+		Me.TableLayoutPanel1.Controls.Add(Me.dtMaintenanceVariableOverheadEffectiveDate, 1, 10)
 		Me.TableLayoutPanel1.Location = New System.Drawing.Point(3, 224)
 		Me.TableLayoutPanel1.Name = "TableLayoutPanel1"
-		Me.TableLayoutPanel1.RowCount = 25
-		Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 15.0!))
-		Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 2.0!))
-		Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 19.0!))
-		Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 2.0!))
-		Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 25.0!))
-		Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 4.0!))
-		Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 7.0!))
-		Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 18.0!))
-		Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 3.0!))
-		Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 23.0!))
-		Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 3.0!))
-		Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 39.0!))
-		Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 3.0!))
-		Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 13.0!))
-		Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 27.0!))
-		Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 3.0!))
-		Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 61.0!))
-		Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 2.0!))
-		Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 19.0!))
-		Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 27.0!))
-		Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 3.0!))
-		Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 34.0!))
-		Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 2.0!))
+		Me.TableLayoutPanel1.RowCount = 11
+		Me.TableLayoutPanel1.AutoSize = True
+		For iRow As Integer = 1 To 11
+			Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.AutoSize))
+		Next
 		Me.TableLayoutPanel1.Size = New System.Drawing.Size(797, 459)
 		Me.TableLayoutPanel1.TabIndex = 0
 		'
@@ -822,6 +803,7 @@ Partial Class frmMachineDefinition
 		Me.Controls.Add(Me.lblDescription)
 		Me.Controls.Add(Me.lblName)
 		Me.Name = "frmMachineDefinition"
+		Me.Text = "Machine Definition"
 		Me.Panel2.ResumeLayout(False)
 		Me.pnlMaintenanceFixedOverhead.ResumeLayout(False)
 		Me.pnlMaintenanceVariableOverhead.ResumeLayout(False)

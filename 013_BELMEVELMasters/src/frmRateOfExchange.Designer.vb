@@ -79,6 +79,7 @@ Partial Class frmRateOfExchange
     Me.Controls.Add(Me.lblDateOfExchange)
     Me.Controls.Add(Me.pnlGridContainer)
     Me.Name = "frmRateOfExchange"
+    Me.Text = "Rate Of Exchange"
     Me.pnlGridContainer.ResumeLayout(False)
 
   End Sub
