@@ -180,12 +180,13 @@ Partial Class frmWorkCenter
         'TableLayoutPanel1
         '
         resources.ApplyResources(Me.TableLayoutPanel1, "TableLayoutPanel1")
-        Me.TableLayoutPanel1.Controls.Add(Me.txtDescription, 0, 1)
-        Me.TableLayoutPanel1.Controls.Add(Me.txtWorkCenter, 0, 0)
-        Me.TableLayoutPanel1.Controls.Add(Me.TableLayoutPanel2, 1, 0)
-        Me.TableLayoutPanel1.Controls.Add(Me.lblDescription, 0, 2)
-        Me.TableLayoutPanel1.Controls.Add(Me.chkOutsourced, 0, 3)
-        Me.TableLayoutPanel1.Controls.Add(Me.TableLayoutPanel3, 1, 2)
+        Me.TableLayoutPanel1.Controls.Add(Me.lblName, 0, 0)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtDescription, 1, 1)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtWorkCenter, 1, 0)
+        Me.TableLayoutPanel1.Controls.Add(Me.TableLayoutPanel2, 2, 0)
+        Me.TableLayoutPanel1.Controls.Add(Me.lblDescription, 0, 1)
+        Me.TableLayoutPanel1.Controls.Add(Me.chkOutsourced, 0, 2)
+        Me.TableLayoutPanel1.Controls.Add(Me.TableLayoutPanel3, 2, 1)
         Me.TableLayoutPanel1.Name = "TableLayoutPanel1"
         '
         'TableLayoutPanel3

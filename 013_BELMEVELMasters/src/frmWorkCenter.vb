@@ -149,10 +149,11 @@ Partial Public Class frmWorkCenter
         grd.SetHeaderName(ECOL.Efficiency, "Efficiency")
     End Sub
 
-    ''' <summary>Shows the entry panel with the name box.</summary>
+    ''' <summary>Shows the entry panel and the list of work centres (the name is typed in txtWorkCenter, not the strip's box).</summary>
     Private Sub FillLayoutMain()
         pnlOuterSub.Visible = True
         pnlMasterName.Visible = True
+        MyBase.txtName.Visible = False
     End Sub
 
     ''' <summary>Sets the mode from the entry on screen: altering a stored one, else creating.</summary>
