@@ -511,6 +511,8 @@ Public Class MasterBaseNew
         If kids.Count = 0 OrElse kids.Exists(Function(c) c.Location <> kids(0).Location) OrElse TypeOf parent Is FlowLayoutPanel OrElse TypeOf parent Is TableLayoutPanel Then Return
         Const pad As Integer = 4
         Dim x As Integer = pad, y As Integer = pad, rowHeight As Integer = 0
+        ' A group box's rows start under its caption.
+        If (TypeOf parent Is GroupBox OrElse TypeOf parent Is Landevel.UI.XpGroupBox2) AndAlso parent.Text <> "" Then y += parent.Font.Height
         For Each c As Control In kids
             If TypeOf c Is Panel AndAlso c.Controls.Count = 0 Then c.Size = Size.Empty : c.SendToBack() : Continue For
             If TypeOf c Is Label Then c.AutoSize = True
