@@ -185,6 +185,14 @@ Public Class frmCurrency
         ID = Nothing
         txtCurrencySymbol.Text = "" : txtFormalName.Text = "" : txtDecimalPlaces.Text = "2" : txtDecimalSymbol.Text = ""
         ChkInMillions.Checked = False : ChkIsSuffix.Checked = False : ChkHasSpace.Checked = False
+        ' The new currency starts with no rates.
+        For Each g As GridExtensions.DataEntryGrid In New GridExtensions.DataEntryGrid() {grdStdRate, grdSellingRate, grdBuyingRate}
+            For r As Integer = iStartRow To g.RowCount
+                For c As Integer = 1 To g.ColCount
+                    g(r, c).Text = ""
+                Next
+            Next
+        Next
         txtCurrencySymbol.Focus()
     End Sub
 
@@ -326,6 +334,10 @@ Public Class frmCurrency
 
     ''' <summary>Stores the dated rates typed in the standard, selling and buying grids for the saved currency.</summary>
     Private Sub MapExchangeRates()
+        ' The grids hold the currency's rates: they replace those stored by an earlier save.
+        For Each table As String In New String() {"StandardExchangeRate", "SellingExchangeRate", "BuyingExchangeRate"}
+            CompanyConnect.execute("DELETE FROM " & table & " WHERE CurrencyID = @p0", entityCurrency.PrimaryKey)
+        Next
         For r As Integer = iStartRow To grdStdRate.RowCount
             If TypedDate(grdStdRate(r, ESTDCOL.Date).Text) Is Nothing OrElse Not IsNumeric(grdStdRate(r, ESTDCOL.Rate).Text) Then Continue For
             Dim rate As StandardExchangeRate = CType(entityCurrency.CreateStandardExchangeRateRow(), StandardExchangeRate)

@@ -125,4 +125,26 @@ Public Class MastersAlterDeleteTests
         Dim row As DataRow = db.Query("HomeCo", "SELECT Name, UnderID, StatusID FROM Project WHERE ID = " & b).Rows(0)
         Assert.Equal({"Site B Annex", CStr(a), CStr(running)}, {CStr(row(0)), CStr(row(1)), CStr(row(2))})
     End Sub
+
+    <Fact>
+    Public Sub CurrencySavedTwiceKeepsItsRateOnceAndTheNextStartsWithNone()
+        Dim rateCount As Func(Of String, Integer) = Function(symbol) db.Query("HomeCo", "SELECT r.MultiplyRate FROM StandardExchangeRate r, tblCurrency c WHERE r.CurrencyID = c.Currency_ID AND c.Currency_Name = '" & symbol & "'").Rows.Count
+        MasterRecordsTests.OnMaster(WID.Masters.Accounts.Currencies,
+            Sub(f)
+                Dim symbol As Control = CType(Field(f, "txtCurrencySymbol"), Control)
+                symbol.Text = "CHF"
+                Dim rates As GridExtensions.DataEntryGrid = CType(Field(f, "grdStdRate"), GridExtensions.DataEntryGrid)
+                rates(3, 3).Text = "01-04-2024"
+                rates(3, 4).Text = "93.5"
+                Press(f, Keys.Control Or Keys.A)
+                Press(f, Keys.Control Or Keys.A)
+                Assert.Equal(1, rateCount("CHF"))
+                Press(f, Keys.Alt Or Keys.C)
+                Assert.Equal("", rates(3, 4).Text)
+                symbol.Text = "SEK"
+                Press(f, Keys.Control Or Keys.A)
+            End Sub)
+        Assert.Equal(0, rateCount("SEK"))
+        Assert.Equal(1, db.Query("HomeCo", "SELECT Currency_ID FROM tblCurrency WHERE Currency_Name = 'SEK'").Rows.Count)
+    End Sub
 End Class
