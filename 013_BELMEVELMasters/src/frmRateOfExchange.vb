@@ -10,6 +10,8 @@ Partial Public Class frmRateOfExchange : Inherits MasterBaseNew : Implements IDa
   Private Sub AddColumn(ByVal g As GridExtensions.DataEntryGrid, ByVal colIndex As Integer, ByVal caption As String, Optional ByVal format As String = "", Optional ByVal readOnlyColumn As Boolean = False, Optional ByVal hidden As Boolean = False, Optional ByVal width As Integer = 0, Optional ByVal captionFields As String() = Nothing)
     If g.ColCount < colIndex Then g.ColCount = colIndex
     If g.RowCount < EROW.Header Then g.RowCount = EROW.Header
+    ' The caption rows stay above the currencies (ClearData keeps them).
+    If g.FrozenRows < EROW.Header Then g.FrozenRows = EROW.Header
     g(EROW.Header, colIndex).Text = caption
     If captionFields IsNot Nothing Then g(EROW.Title, colIndex).Text = String.Join(" ", captionFields)
     If format.Contains(".") Then g.SetColumnFormat(colIndex, "N" & (format.Length - format.IndexOf(".") - 1))

@@ -351,6 +351,7 @@ Public Class MasterRecordsTests
                      Assert.Equal(63.5, CDbl(db.Query("HomeCo", "SELECT MultiplyRate FROM BuyingExchangeRate WHERE CurrencyID = " & currencyID).Rows.Cast(Of DataRow)().Single()(0)))
                      f.GetType().GetMethod("FillExchangeRatesNew", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {Date.Today})
                      Assert.Equal(63.5, CDbl(grd(rowOf(), 7).Text))
+                     Assert.Equal("Buying Rate", grd(2, 7).Text)
                      PressYes(f, Keys.Alt Or Keys.D)
                      Assert.Equal(0, db.Query("HomeCo", "SELECT MultiplyRate FROM BuyingExchangeRate WHERE CurrencyID = " & currencyID).Rows.Count)
                  End Sub)
