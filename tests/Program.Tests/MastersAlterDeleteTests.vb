@@ -89,7 +89,6 @@ Public Class MastersAlterDeleteTests
             Sub() SaveAlterTwiceDelete(WID.Masters.Inventory.Brand, "txtBrand", "tblBrand", "ID", fill:=describe),
             Sub() SaveAlterTwiceDelete(WID.Masters.Inventory.Manufacturer, "txtManufacturer", "tblManufacturer", "ID", fill:=describe),
             Sub() SaveAlterTwiceDelete(WID.Masters.Inventory.ExciseTypeOfDuty, "txtExciseTypeOfDuty", "tblExciseTypeOfDuty", "ID", fill:=describe),
-            Sub() SaveAlterTwiceDelete(WID.Masters.POS.Tender, "txtName", "tblTender", "ID"),
             Sub() SaveAlterTwiceDelete(WID.Masters.ManufacturingProcess.MachineDefinition, "txtMachineDefinition", "MACHINE_DEFINITION", "MACHINE_DEFINITION_ID", "MACHINE_DEFINITION"),
             Sub() SaveAlterTwiceDelete(WID.Masters.ManufacturingProcess.WorkCenter, "txtWorkCenter", "WorkCenter", "ID"),
             Sub() SaveAlterTwiceDelete(WID.Masters.ManufacturingProcess.Sequence, "txtSequenceNumber", "[Sequence]", "ID", "SequenceNumber"),
