@@ -95,10 +95,14 @@ Public Class frmInventoryAllocationNew : Inherits XtraBaseDialog : Implements II
     Private Function AcceptScreen() As Boolean
         If Not grd.SaveGrid() Then Return False
         Dim items As InventoryAllocations = CType(Parameters.AA.List_InventoryAllocations, InventoryAllocations)
+        Dim before As List(Of InventoryAllocation) = items.Cast(Of InventoryAllocation)().ToList()
         items.Clear()
         For r As Integer = 1 To grd.RowCount
             Dim IA As InventoryAllocation = GetInventoryAllocationObject(r)
-            If IA IsNot Nothing Then items.Add(IA)
+            If IA Is Nothing Then Continue For
+            If r <= before.Count AndAlso before(r - 1).StockItemID = IA.StockItemID Then IA.List_BatchAllocations.AddRange(before(r - 1).List_BatchAllocations)
+            If Not DisplaySerialNoForm(IA) Then Return False
+            items.Add(IA)
         Next
         Return True
     End Function
@@ -122,7 +126,18 @@ Public Class frmInventoryAllocationNew : Inherits XtraBaseDialog : Implements II
     End Sub
     Private Function DisplayItemAllocationForm(ByVal rowIndex As Integer, ByVal IA As InventoryAllocation) As Boolean
     End Function
+    ''' <summary>
+    ''' The line of an item kept by serial number (013's item screen) with fewer serial numbers than its quantity opens the
+    ''' serial number window, whose numbers the line keeps. False when the window was left.
+    ''' </summary>
     Private Function DisplaySerialNoForm(ByVal IA As InventoryAllocation) As Boolean
+        IA.ItemAccount = Global.BELMEVEL.Masters.StockItem.GetStockItem(IA.StockItemID)
+        IA.SerialNos = frmSerialNo.SerialNames(IA).Select(Function(n) CType(New SerialNumber(n), BELMEVEL.ISerialNumber)).ToList()
+        If Not SerialNoListView.DisplaySerialNoList(IA, Nothing, Parameters.Voucher.VoucherDate) Then Return True
+        Using serials As ISerialNumber = ChildWindowFactory.GetSerialNumberWindow()
+            CType(serials, frmSerialNo).Parameters = New ParamSerialNo With {.IA = IA, .voucher = Parameters.Voucher}
+            Return serials.ShowDialog() = DialogResult.OK
+        End Using
     End Function
     Private Sub DisplayUnitsForm(ByVal IA As InventoryAllocation)
     End Sub

@@ -1,4 +1,4 @@
-Friend Class frmSerialNo
+Public Class frmSerialNo
     Public WithEvents grd As GridExtensions.DataEntryGrid
 
     Public Sub New()

@@ -1,0 +1,60 @@
+Imports System.Data
+Imports BELMEVEL
+Imports BELMEVEL.Reports
+Imports DRADEREL
+
+''' <summary>
+''' Serial numbers: an item kept by serial number (013's item screen) entered on a voucher's item line opens the serial
+''' number window (012 frmSerialNo); the numbers are saved under the line's batch (BatchSerialNumbers) and the
+''' serial number details report (R36) lists them.
+''' </summary>
+<Collection("Company")>
+Public Class SerialNumberTests
+    Private ReadOnly db As CompanyDatabaseFixture
+
+    Public Sub New(ByVal fixture As CompanyDatabaseFixture)
+        db = fixture
+    End Sub
+
+    Private Shared Sub Type(ByVal g As GridExtensions.DataEntryGrid, ByVal row As Integer, ByVal col As Integer, ByVal text As String)
+        g.CurrentCell.MoveTo(row, col)
+        g.CurrentCell.StartEdit()
+        g.Controls.OfType(Of TextBox)().Single().Text = text
+        Assert.True(g.CurrentCell.ConfirmChanges(), text)
+    End Sub
+
+    <Fact>
+    Public Sub ASerialNumberedItemsLineTakesItsSerialNumbersWhichAreSavedAndReloadedWithTheVoucher()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Serial Buyer')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Serial Sales', 230)",
+                   "INSERT INTO tblStockItem (Name, TrackSerialNumbers) VALUES ('Phone SN', 1)")
+        Dim opened As New List(Of String)
+        VoucherJobsTests.WithMain(Sub(main)
+                                      Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Sales")
+                                      voucher.Controls.Find("txt_Narration", True).Single().Text = "Serials sold"
+                                      VoucherEntryTests.Enter(voucher, 1, 3, "Serial Buyer")
+                                      VoucherEntryTests.Enter(voucher, 1, 8, "200")
+                                      VoucherJobsTests.Answering(Sub(f)
+                                                                     opened.Add(f.GetType().Name)
+                                                                     f.BeginInvoke(New Action(Sub()
+                                                                                                  Dim g As GridExtensions.DataEntryGrid = CType(Field(f, "grd"), GridExtensions.DataEntryGrid)
+                                                                                                  If opened.Count = 2 Then
+                                                                                                      Type(g, 1, 2, "IMEI-1") : Type(g, 2, 2, "IMEI-2")
+                                                                                                      CType(Field(f, "ButtonOK"), Button).PerformClick()
+                                                                                                      Return
+                                                                                                  End If
+                                                                                                  Type(g, 1, 1, "Phone SN") : Type(g, 1, 2, "2") : Type(g, 1, 3, "100")
+                                                                                                  g.RaiseCurrentCellKeyDown(New KeyEventArgs(Keys.Control Or Keys.A))
+                                                                                              End Sub))
+                                                                 End Sub, Sub() VoucherEntryTests.Enter(voucher, 2, 3, "Serial Sales"))
+                                      Press(voucher, Keys.Control Or Keys.A)
+                                  End Sub)
+        Assert.Equal(New String() {"frmInventoryAllocationNew", "frmSerialNo"}, opened.ToArray())
+        Dim id As Integer = CInt(db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Narration = 'Serials sold'").Rows(0)(0))
+        Dim saved As String() = db.Query("HomeCo", "SELECT s.Name FROM BatchSerialNumbers s INNER JOIN BatchAllocations b ON b.BatchAllocationsID = s.BatchAllocationsID WHERE b.VouchersID = " & id & " ORDER BY s.Name").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray()
+        Assert.Equal(New String() {"IMEI-1", "IMEI-2"}, saved)
+        VoucherJobsTests.WithMain(Sub(main)
+                                      Dim line As InventoryAllocation = CType(Voucher.GetVoucher(id), GeneralVoucher).LIST_ACCOUNTINGALLOCATIONS.Cast(Of AccountingAllocation)().SelectMany(Function(a) a.List_InventoryAllocations.Cast(Of InventoryAllocation)()).Single()
+                                      Assert.Equal(New String() {"IMEI-1", "IMEI-2"}, CType(Assert.Single(line.List_BatchAllocations), BatchAllocation).List_SerialNo.Cast(Of ISerialNumber)().Select(Function(n) n.Name).ToArray())
+                                  End Sub)
+    End Sub
+End Class
