@@ -453,9 +453,10 @@ Public Class BaseReports
         ShowCustomize_Base(eTab, iUserTabIndex, Options, selectControl)
     End Sub
 
-    ''' <summary>Shows the report's options dialog and refreshes the report when it closes with OK.</summary>
+    ''' <summary>Shows the report's options dialog; when it closes with OK, takes its choices (UpdateReportParameters) and refreshes the report.</summary>
     Protected Sub ShowCustomizeDialog(ByVal frm As Form, ByVal dlg As Form)
         If dlg.ShowDialog(frm) = DialogResult.OK Then
+            If TypeOf dlg Is IReportCustomizeDialog Then CType(dlg, IReportCustomizeDialog).UpdateReportParameters()
             _isReportCustomized = True
             CType(frm, IReportForm).RefreshReport(frm)
         End If

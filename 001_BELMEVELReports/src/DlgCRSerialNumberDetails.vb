@@ -189,6 +189,7 @@ Public Class DlgCRSerialNumberDetails
 
             .Close()
         End With
+        Me.cboStockItem.BindDataWithSelect(Me.cboStockItem.DropDownItems.OfType(Of AutoCompleteComboItem)().ToList(), "Value", "Text", False)
         Me.cboStockItem.SelectedValue = Integer.MinValue
 
     End Sub

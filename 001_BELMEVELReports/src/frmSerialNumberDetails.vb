@@ -54,6 +54,7 @@ Public Class frmSerialNumberDetails
 
     Private Sub Customize()
 
+        If Me.Options Is Nothing Then Me.Options = New ParamSerialNumberDetail With {.StockItemID = Integer.MinValue}
         Me.DisplayOptions = CType(Me.Options, ParamSerialNumberDetail)
 
     End Sub
@@ -211,7 +212,23 @@ Public Class frmSerialNumberDetails
         Me.CheckSize()
     End Sub
 
+    ''' <summary>The serial numbers of the options, a row each: item, serial number, voucher, party, rate, amount.</summary>
     Public Sub UpdateReport() Implements IReportForm.UpdateReport
+
+        Me.FillData()
+        Me.grd.RowCount = data.VoucherRows.Count
+        For r As Integer = 1 To data.VoucherRows.Count
+            Dim row As Collection.SerialNumberDetails.VoucherRow = CType(data.VoucherRows(r - 1), Collection.SerialNumberDetails.VoucherRow)
+            Me.grd(r, ECOL.ItemName).Text = row.ItemName
+            Me.grd(r, ECOL.SerialNo).Text = row.SerialNumber
+            Me.grd(r, ECOL.SerialNo).Tag = row.SerialNumber
+            Me.grd(r, ECOL.VchrDate).Text = row.VoucherDate.ToString("d-MMM-yyyy")
+            Me.grd(r, ECOL.PartyName).Text = row.PartyName
+            Me.grd(r, ECOL.VoucherType).Text = row.VoucherType
+            Me.grd(r, ECOL.VoucherNumber).Text = row.VoucherNo
+            Me.grd(r, ECOL.Rate).Text = row.Rate.ToString("0.00")
+            Me.grd(r, ECOL.Amount).Text = row.Amount.ToString("0.00")
+        Next
 
     End Sub
 
@@ -360,9 +377,10 @@ Public Class SerialNumberHistoryData
 
     End Property
 
+    ''' <summary>The vouchers of the options' serial number of the options' stock item.</summary>
     Private Function PutSerialNumberData() As Collection.SerialNumberDetails.VoucherData
 
-        Return Nothing
+        Return SerialNumberDetailData.SerialNumberRows(DisplayOptions.StockItemID, DisplayOptions.SerialNumber)
 
     End Function
 

@@ -41,6 +41,7 @@ Public Class frmSerialNumberHistory
 
         'This call is required by the Windows Form Designer.
         InitializeComponent()
+        Me.Options = New ParamSerialNumberHistory
     End Sub
 
     Private Sub Customize()
@@ -180,6 +181,7 @@ Public Class frmSerialNumberHistory
     End Sub
 
     Public Overloads Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
+        Me.UpdateReport()
     End Sub
 
     Public Overloads Sub SetParam(ByVal Options As Object)
@@ -198,7 +200,22 @@ Public Class frmSerialNumberHistory
     End Sub
 
 
+    ''' <summary>The vouchers of the serial number, a row each: date, party, voucher, godown, batch, rate, amount.</summary>
     Public Sub UpdateReport() Implements IReportForm.UpdateReport
+
+        Me.FillData()
+        Me.grd.RowCount = data.VoucherRows.Count
+        For r As Integer = 1 To data.VoucherRows.Count
+            Dim row As Collection.SerialNumberDetails.VoucherRow = CType(data.VoucherRows(r - 1), Collection.SerialNumberDetails.VoucherRow)
+            Me.grd(r, ECOL.VchrDate).Text = row.VoucherDate.ToString("d-MMM-yyyy")
+            Me.grd(r, ECOL.PartyName).Text = row.PartyName
+            Me.grd(r, ECOL.VoucherType).Text = row.VoucherType
+            Me.grd(r, ECOL.VoucherNumber).Text = row.VoucherNo
+            Me.grd(r, ECOL.GodownName).Text = row.GodownName
+            Me.grd(r, ECOL.BatchName).Text = row.BatchName
+            Me.grd(r, ECOL.Rate).Text = row.Rate.ToString("0.00")
+            Me.grd(r, ECOL.Amount).Text = row.Amount.ToString("0.00")
+        Next
 
     End Sub
 

@@ -57,4 +57,33 @@ Public Class SerialNumberTests
                                       Assert.Equal(New String() {"IMEI-1", "IMEI-2"}, CType(Assert.Single(line.List_BatchAllocations), BatchAllocation).List_SerialNo.Cast(Of ISerialNumber)().Select(Function(n) n.Name).ToArray())
                                   End Sub)
     End Sub
+    <Fact>
+    Public Sub R36SerialNumberDetailsListTheSavedSerialNumbersAndF12PicksTheItem()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Report Buyer')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Report Sales', 230)",
+                   "INSERT INTO tblStockItem (Name, TrackSerialNumbers) VALUES ('Tablet SN', 1), ('Watch SN', 1)")
+        Dim ids As Dictionary(Of String, Integer) = db.Query("HomeCo", "SELECT ID, Name FROM LEDGER WHERE Name LIKE 'Report %' UNION ALL SELECT ID, Name FROM tblStockItem WHERE Name IN ('Tablet SN', 'Watch SN')").Rows.Cast(Of DataRow)().ToDictionary(Function(r) CStr(r("Name")), Function(r) CInt(r("ID")))
+        VoucherJobsTests.WithMain(Sub(main)
+                                      Dim v As New SalesVoucher With {.VoucherTypeID = 5, .VoucherNumber = "SN-R", .VoucherDate = New Date(2026, 12, 12), .PartyName = "Report Buyer"}
+                                      Dim sales As New AccountingAllocation With {.LedgerID = ids("Report Sales"), .Amount = 700D}
+                                      For Each item As Object() In {New Object() {"Tablet SN", 300D, "T-1"}, New Object() {"Watch SN", 400D, "W-1"}}
+                                          Dim line As New InventoryAllocation With {.StockItemID = ids(CStr(item(0))), .Quantity = 1D, .Rate = CDec(item(1)), .Amount = CDec(item(1))}
+                                          Dim batch As New BatchAllocation With {.GodownName = "Main Location", .Quantity = 1D}
+                                          CType(batch.List_SerialNo, SerialNumbers).Add(New SerialNumber(CStr(item(2))))
+                                          line.List_BatchAllocations.Add(batch)
+                                          sales.List_InventoryAllocations.Add(line)
+                                      Next
+                                      v.LIST_ACCOUNTINGALLOCATIONS.Add(New AccountingAllocation With {.LedgerID = ids("Report Buyer"), .Amount = 700D, .IsDeemedPositive = True})
+                                      v.LIST_ACCOUNTINGALLOCATIONS.Add(sales)
+                                      v.Save()
+
+                                      main.Show()
+                                      Dim report As Form = ReportsR24Tests.Open("SerialNumberDetails")
+                                      Dim grd As Syncfusion.Windows.Forms.Grid.GridControl = CType(Field(report, "grd"), Syncfusion.Windows.Forms.Grid.GridControl)
+                                      Dim mine = Function() ReportsR24Tests.Rows(grd, 1, 2, 3, 4, 7, 11, 12).Where(Function(r) r.Contains("SN-R")).ToArray()
+                                      Assert.Equal({"Tablet SN T-1 12-Dec-2026 Report Buyer SN-R 300.00 300.00", "Watch SN W-1 12-Dec-2026 Report Buyer SN-R 400.00 400.00"}, mine())
+                                      ReportsR24Tests.Customize(main, Sub(dlg) CType(Field(dlg, "cboStockItem"), BELMEVEL.UI.Controls.AutoCompleteCombo).SelectedValue = ids("Watch SN"))
+                                      Assert.Equal({"Watch SN W-1 12-Dec-2026 Report Buyer SN-R 400.00 400.00"}, mine())
+                                      report.Close()
+                                  End Sub)
+    End Sub
 End Class
