@@ -5,13 +5,15 @@
 Public Class BELMEVELConnection
 
     Private Shared _connection As ADODB.Connection
+    Private Shared _database As String
 
-    ''' <summary>The ADO connection to the open company's database, opened when first asked for.</summary>
+    ''' <summary>The ADO connection to the open company's database, opened when first asked for (again when another company is open).</summary>
     Public Shared ReadOnly Property belmevelDBconn() As ADODB.Connection
         Get
-            If _connection Is Nothing OrElse _connection.State = ADODB.ObjectStateEnum.adStateClosed Then
+            If _connection Is Nothing OrElse _connection.State = ADODB.ObjectStateEnum.adStateClosed OrElse _database <> GetDatabase() Then
+                _database = GetDatabase()
                 _connection = New ADODB.Connection
-                _connection.Open(gCon.GetDestinationProvider & GetDatabase())
+                _connection.Open(gCon.GetDestinationProvider & _database)
             End If
             Return _connection
         End Get
