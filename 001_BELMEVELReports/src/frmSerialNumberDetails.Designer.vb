@@ -40,6 +40,9 @@ Partial Class frmSerialNumberDetails
         'pnlGridContainer
         '
         Me.pnlGridContainer.Controls.Add(Me.grd)
+        Me.pnlGridContainer.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.grd.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Controls.Add(Me.pnlGridContainer)
         '
         'grd
         '

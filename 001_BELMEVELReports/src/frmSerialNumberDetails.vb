@@ -61,6 +61,7 @@ Public Class frmSerialNumberDetails
 
     Private Sub InitialiseGrdDet()
 
+        Me.grd.ColCount = ECOL.Amount
         Me.grd.GetGridCell(0, ECOL.ItemName).Text = GridTextMessageProvider.GetLocaleString(eMsg.MSG_ITEM, True)
         Me.grd.GetGridCell(0, ECOL.SerialNo).Text = GridTextMessageProvider.GetLocaleString(eMsg.MSG_SERIAL_NUMBER, True)
         Me.grd.GetGridCell(0, ECOL.VchrDate).Text = GridTextMessageProvider.GetLocaleString(eMsg.MSG_HDR_DATE, True)

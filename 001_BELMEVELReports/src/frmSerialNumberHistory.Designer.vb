@@ -39,6 +39,9 @@ Partial Class frmSerialNumberHistory
         '
         Me.pnlGridContainer.Controls.Add(Me.grdGT)
         Me.pnlGridContainer.Controls.Add(Me.grd)
+        Me.pnlGridContainer.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.grd.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Controls.Add(Me.pnlGridContainer)
         '
         'grd
         '

@@ -52,6 +52,7 @@ Public Class frmSerialNumberHistory
 
     Private Sub InitialiseGrdDet()
 
+        Me.grd.ColCount = ECOL.Amount
         Me.grd.GetGridCell(0, ECOL.VchrDate).Text = GridTextMessageProvider.GetLocaleString(eMsg.MSG_HDR_DATE, True)
         Me.grd.GetGridCell(0, ECOL.PartyName).Text = GridTextMessageProvider.GetLocaleString(eMsg.MSG_ACCOUNT, True)
         Me.grd.GetGridCell(0, ECOL.Address).Text = GridTextMessageProvider.GetLocaleString(eMsg.MSG_ADDRESS, True)
