@@ -37,34 +37,35 @@ Partial Public Class frmManufacturingProcessOrder
     Private Const sUSSERMESSAGE As String = "User Message"
     Private Const CtrlUp As Keys = Keys.Control Or Keys.Up
     Public Sub New(ByVal iVouchersID As Integer, ByVal bMemorizedDocument As Boolean, Optional ByVal MemorizeDate As Date = Nothing, Optional ByVal IsAccountingMode As Boolean = False)
-        MyBase.New()
-        InitializeComponent()
+        Me.New(iVouchersID)
+        IsMemorizedEntry = bMemorizedDocument
     End Sub
 
     'Display Posted Invoice Entry Object
     Public Sub New(ByVal Inv As InvoiceVoucher)
-        MyBase.New()
-        InitializeComponent()
+        Me.New(Inv.VoucherID)
     End Sub
 
     Public Sub New(ByVal iVouchersID As Integer)
-        MyBase.New()
-        InitializeComponent()
+        Me.New(sMOAbbr, 0)
+        VouchersID = iVouchersID
     End Sub
 
     Public Sub New(ByVal laVoucherTypeAbbr As String, ByVal laVoucherTypeID As Integer)
-        MyBase.New()
+        MyBase.New(laVoucherTypeAbbr, laVoucherTypeID)
         InitializeComponent()
+        mVoucherTypeAbbr = laVoucherTypeAbbr
+        mVoucherTypeId = laVoucherTypeID
+        MfgOrder = New ManufacturingOrder
     End Sub
 
     Public Sub New(ByVal laVoucherTypeAbbr As String, ByVal laVoucherTypeID As Integer, ByVal voucherDate As Date, ByVal IsAccountingMode As Boolean)
-        MyBase.New()
-        InitializeComponent()
+        Me.New(laVoucherTypeAbbr, laVoucherTypeID)
+        StartDateTime = voucherDate
     End Sub
 
     Public Sub New(ByVal laVoucherTypeAbbr As String, ByVal laVoucherTypeID As Integer, ByVal IsAccountingMode As Boolean)
-        MyBase.New()
-        InitializeComponent()
+        Me.New(laVoucherTypeAbbr, laVoucherTypeID)
     End Sub
 
     'Used to call Transaction Fill Memorize Entry function in Payment Accounts Mode if there is no Transaction
