@@ -126,18 +126,9 @@ Public Class frmInventoryAllocationNew : Inherits XtraBaseDialog : Implements II
     End Sub
     Private Function DisplayItemAllocationForm(ByVal rowIndex As Integer, ByVal IA As InventoryAllocation) As Boolean
     End Function
-    ''' <summary>
-    ''' The line of an item kept by serial number (013's item screen) with fewer serial numbers than its quantity opens the
-    ''' serial number window, whose numbers the line keeps. False when the window was left.
-    ''' </summary>
+    ''' <summary>The serial numbers of an item kept by serial number (frmSerialNo.Display); False when the window was left.</summary>
     Private Function DisplaySerialNoForm(ByVal IA As InventoryAllocation) As Boolean
-        IA.ItemAccount = Global.BELMEVEL.Masters.StockItem.GetStockItem(IA.StockItemID)
-        IA.SerialNos = frmSerialNo.SerialNames(IA).Select(Function(n) CType(New SerialNumber(n), BELMEVEL.ISerialNumber)).ToList()
-        If Not SerialNoListView.DisplaySerialNoList(IA, Nothing, Parameters.Voucher.VoucherDate) Then Return True
-        Using serials As ISerialNumber = ChildWindowFactory.GetSerialNumberWindow()
-            CType(serials, frmSerialNo).Parameters = New ParamSerialNo With {.IA = IA, .voucher = Parameters.Voucher}
-            Return serials.ShowDialog() = DialogResult.OK
-        End Using
+        Return frmSerialNo.Display(IA, Parameters.Voucher, Nothing, Parameters.Voucher.VoucherDate)
     End Function
     Private Sub DisplayUnitsForm(ByVal IA As InventoryAllocation)
     End Sub

@@ -30,6 +30,20 @@ Public Class frmSerialNo : Inherits Global.BELMEVEL.Masters.frmSerialNo : Implem
         Return IA.List_BatchAllocations.Cast(Of BatchAllocation)().SelectMany(Function(b) b.List_SerialNo.Cast(Of BELMEVEL.ISerialNumber)()).Select(Function(s) s.Name).ToArray()
     End Function
 
+    ''' <summary>
+    ''' The line of an item kept by serial number (013's item screen) with fewer serial numbers than its quantity
+    ''' (SerialNoListView) opens the window over it; the line keeps its numbers. False when the window was left.
+    ''' </summary>
+    Friend Shared Function Display(ByVal IA As InventoryAllocation, ByVal voucher As Voucher, ByVal voucherType As VoucherTypeInfo, ByVal voucherDate As Date) As Boolean
+        IA.ItemAccount = Global.BELMEVEL.Masters.StockItem.GetStockItem(IA.StockItemID)
+        IA.SerialNos = SerialNames(IA).Select(Function(n) CType(New SerialNumber(n), BELMEVEL.ISerialNumber)).ToList()
+        If Not SerialNoListView.DisplaySerialNoList(IA, voucherType, voucherDate) Then Return True
+        Using serials As ISerialNumber = ChildWindowFactory.GetSerialNumberWindow()
+            CType(serials, frmSerialNo).Parameters = New ParamSerialNo With {.IA = IA, .voucher = voucher}
+            Return serials.ShowDialog() = DialogResult.OK
+        End Using
+    End Function
+
     Private Sub frmSerialNo_Accept(ByVal sender As Object, ByRef e As System.ComponentModel.CancelEventArgs) Handles MyBase.Accept
         Dim IA As InventoryAllocation = Parameters.IA
         If IA.List_BatchAllocations.Count = 0 Then IA.List_BatchAllocations.Add(New BatchAllocation With {.Quantity = IA.Quantity, .Rate = IA.Rate, .Amount = IA.Amount})

@@ -293,11 +293,7 @@ Partial Public Class frmStockJournal
         RemoveHandler BELMEVEL.Common.ActivityManager.Activity, AddressOf ResetTimer
         Try
 
-            If SerialNoListView.DisplaySerialNoList(IA, Me.Document.VoucherType, Me.DTP_VoucherDate.Value(Me.Document.VoucherType.ApplicableFrom)) Then
-                Return True
-            Else
-                Return False
-            End If
+            Return frmSerialNo.Display(IA, Me.Document, Me.Document.VoucherType, Me.DTP_VoucherDate.Value(Me.Document.VoucherType.ApplicableFrom))
         Finally
             AddHandler BELMEVEL.Common.ActivityManager.Activity, AddressOf ResetTimer
         End Try
@@ -604,6 +600,7 @@ Partial Public Class frmStockJournal
                     .BatchAllocations(0).Amount = .Amount
                     .BatchAllocations(0).Rate = .Rate
                 End With
+                If col = eCol.Quantity AndAlso Not DisplaySerialNoForm(IA) Then Return False
                 RefreshTransactionPL()
         End Select
         Document.IsSaved = False

@@ -86,4 +86,39 @@ Public Class SerialNumberTests
                                       report.Close()
                                   End Sub)
     End Sub
+    <Fact>
+    Public Sub AStockJournalLineOfASerialNumberedItemTakesItsSerialNumbersWhichAreSavedAndReloaded()
+        db.Execute("HomeCo", "INSERT INTO tblStockItem (Name, TrackSerialNumbers) VALUES ('Router SN', 1)", "INSERT INTO tblGodown (Name) VALUES ('SN Store')")
+        Dim opened As New List(Of String)
+        Dim serials As String = "SELECT s.Name FROM BatchSerialNumbers s INNER JOIN BatchAllocations b ON b.BatchAllocationsID = s.BatchAllocationsID INNER JOIN Vouchers v ON v.VouchersID = b.VouchersID WHERE v.Reference = 'SN-MOVE' ORDER BY s.Name"
+        VoucherJobsTests.WithMain(Sub(main)
+                                      main.Show()
+                                      VoucherJobsTests.Answering(Sub(f)
+                                                                     opened.Add(f.GetType().Name)
+                                                                     If f.GetType().Name <> "frmSerialNo" Then f.Close() : Return
+                                                                     f.BeginInvoke(New Action(Sub()
+                                                                                                  Dim g As GridExtensions.DataEntryGrid = CType(Field(f, "grd"), GridExtensions.DataEntryGrid)
+                                                                                                  Type(g, 1, 2, "R-1") : Type(g, 2, 2, "R-2")
+                                                                                                  CType(Field(f, "ButtonOK"), Button).PerformClick()
+                                                                                              End Sub))
+                                                                 End Sub, Sub()
+                                                                              Dim journal As Form = OtherVoucherWindowsTests.OpenFromGallery(main, "Stock Journal")
+                                                                              journal.Controls.Find("txt_ReferenceNo", True).Single().Text = "SN-MOVE"
+                                                                              OtherVoucherWindowsTests.Enter(journal, "grd1", 4, 1, "Router SN")
+                                                                              OtherVoucherWindowsTests.Enter(journal, "grd1", 4, 2, "SN Store")
+                                                                              Assert.True(OtherVoucherWindowsTests.Enter(journal, "grd1", 4, 6, "2"))
+                                                                              OtherVoucherWindowsTests.Enter(journal, "grd1", 4, 7, "300")
+                                                                              CType(journal.Controls.Find("btnSave", True).Single(), Button).PerformClick()
+                                                                              Assert.Equal(New String() {"R-1", "R-2"}, db.Query("HomeCo", serials).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray())
+                                                                              ' Reopened and saved again, the line keeps its numbers.
+                                                                              Using reopened As New BELMEVEL.Transaction.frmStockJournal(CInt(db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Reference = 'SN-MOVE'").Rows(0)(0)))
+                                                                                  reopened.MdiParent = main
+                                                                                  reopened.Show()
+                                                                                  CType(reopened.Controls.Find("btnSave", True).Single(), Button).PerformClick()
+                                                                              End Using
+                                                                          End Sub)
+                                  End Sub)
+        Assert.Equal(New String() {"frmSerialNo"}, opened.ToArray())
+        Assert.Equal(New String() {"R-1", "R-2"}, db.Query("HomeCo", serials).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray())
+    End Sub
 End Class
