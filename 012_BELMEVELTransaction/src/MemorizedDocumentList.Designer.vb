@@ -76,7 +76,7 @@ Partial Class MemorizedDocumentList
         Me.DataGridView1.ReadOnly = True
         Me.DataGridView1.RowHeadersWidth = 4
         Me.DataGridView1.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
-        Me.DataGridView1.RowTemplate.Height = 15
+        Me.DataGridView1.RowTemplate.Height = 22
         Me.DataGridView1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DataGridView1.ShowCellErrors = False
         Me.DataGridView1.ShowEditingIcon = False

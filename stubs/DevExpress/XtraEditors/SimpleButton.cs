@@ -22,5 +22,15 @@ namespace DevExpress.XtraEditors
         public ImageLocation ImageLocation { get; set; }
         public bool AllowFocus { get; set; } = true;
         public string ToolTip { get; set; }
+
+        // Mono's Button drops a caption that does not fit its bordered text area (under Font.Height + 9
+        // pixels high); the designer's 19-pixel buttons get it drawn over the whole face.
+        protected override void OnPaint(System.Windows.Forms.PaintEventArgs e)
+        {
+            base.OnPaint(e);
+            if (ClientSize.Height < Font.Height + 9)
+                System.Windows.Forms.TextRenderer.DrawText(e.Graphics, Text, Font, ClientRectangle, Enabled ? ForeColor : System.Drawing.SystemColors.GrayText,
+                    System.Windows.Forms.TextFormatFlags.HorizontalCenter | System.Windows.Forms.TextFormatFlags.VerticalCenter);
+        }
     }
 }
