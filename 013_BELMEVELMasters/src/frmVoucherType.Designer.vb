@@ -419,20 +419,20 @@ Partial Class frmVoucherType
         'TableLayoutPanel1
         '
         TableLayoutPanel1.ColumnCount = 2
-        TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 14.04732!))
-        TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 85.95268!))
+        TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 20.8!))
+        TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 79.2!))
         TableLayoutPanel1.Controls.Add(cmdPrintTemplateName, 0, 1)
         TableLayoutPanel1.Controls.Add(txtPrintTemplateName, 1, 1)
         TableLayoutPanel1.Controls.Add(lblDefaultPrinter, 0, 0)
         TableLayoutPanel1.Controls.Add(cboDefaultPrinter, 1, 0)
-        TableLayoutPanel1.Location = New System.Drawing.Point(0, 160)
+        TableLayoutPanel1.Location = New System.Drawing.Point(0, 176)
         TableLayoutPanel1.Name = "TableLayoutPanel1"
         TableLayoutPanel1.RowCount = 4
         TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 20.0!))
+        TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 28.0!))
         TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 20.0!))
         TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 20.0!))
-        TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 20.0!))
-        TableLayoutPanel1.Size = New System.Drawing.Size(673, 78)
+        TableLayoutPanel1.Size = New System.Drawing.Size(673, 48)
         TableLayoutPanel1.TabIndex = 15
         '
         'lblDefaultPrinter
@@ -441,7 +441,7 @@ Partial Class frmVoucherType
         lblDefaultPrinter.ForeColor = System.Drawing.Color.Black
         lblDefaultPrinter.Location = New System.Drawing.Point(3, 3)
         lblDefaultPrinter.Name = "lblDefaultPrinter"
-        lblDefaultPrinter.Size = New System.Drawing.Size(85, 14)
+        lblDefaultPrinter.Size = New System.Drawing.Size(137, 14)
         lblDefaultPrinter.TabIndex = 14
         lblDefaultPrinter.Text = "Default &Printer :"
         '
