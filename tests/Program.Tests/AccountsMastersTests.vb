@@ -18,22 +18,11 @@ Public Class AccountsMastersTests
 
     ''' <summary>Opens the master of the window ID in the main window and hands its screen to use.</summary>
     Private Shared Sub WithMaster(ByVal sWID As String, ByVal use As Action(Of Form))
-        Dim companies As New BELMEVEL.CompanyCollection
-        companies.OpenCompany("HomeCo", True)
-        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
-        Dim main As MDIMain = MDIMain.DefInstance
-        Try
-            main.Show()
-            Application.DoEvents()
-            Call New BELMEVEL.Masters.MasterFactory().Show(sWID)
-            Dim t As Type = BELMEVEL.Masters.MasterFactory.GetFormType(sWID)
-            use(main.MdiChildren.Single(Function(f) f.GetType() Is t))
-        Finally
-            main.Hide()
-            main.Dispose()
-            Singleton.BELMEVELInstance = Nothing
-            companies.Dispose()
-        End Try
+        WithMain(Sub(main)
+                     Call New BELMEVEL.Masters.MasterFactory().Show(sWID)
+                     Dim t As Type = BELMEVEL.Masters.MasterFactory.GetFormType(sWID)
+                     use(main.MdiChildren.Single(Function(f) f.GetType() Is t))
+                 End Sub)
     End Sub
 
     <Fact>

@@ -39,22 +39,14 @@ Public Class CompanyScreensTests
         db = fixture
     End Sub
 
-
     ''' <summary>Runs action, answering the first modal dialog that opens with answer.</summary>
     Private Shared Function WithDialog(ByVal answer As Action(Of Form), ByVal action As Action) As String
         Dim seen As String = Nothing
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
-                               If f Is Nothing Then Return
-                               t.Stop()
-                               seen = f.GetType().FullName
-                               answer(f)
-                           End Sub
-        t.Start()
-        action()
-        t.Stop()
-        t.Dispose()
+        Answering(Sub(f)
+                      If seen IsNot Nothing Then Return
+                      seen = f.GetType().FullName
+                      answer(f)
+                  End Sub, action)
         Return seen
     End Function
 
@@ -87,16 +79,6 @@ Public Class CompanyScreensTests
         Assert.NotEmpty(Directory.GetFiles(gocustompreferences.AutoBackupLocation, "HomeCo*"))
     End Sub
 
-    Private Shared Function MenuEntry(ByVal main As Form, ByVal ParamArray path() As String) As ToolStripMenuItem
-        Dim items As ToolStripItemCollection = main.Controls.OfType(Of DevExpress.XtraBars.BarDockControl)().SelectMany(Function(d) d.Controls.OfType(Of MenuStrip)()).First().Items
-        Dim entry As ToolStripMenuItem = Nothing
-        For Each text As String In path
-            entry = items.OfType(Of ToolStripMenuItem)().First(Function(i) i.Text = text)
-            items = entry.DropDownItems
-        Next
-        Return entry
-    End Function
-
     <Fact>
     Public Sub HomeOnTheToolbarOpensTheHomePageAndToolsMenusOpenDataSyncAndLicensing()
         Dim main As MDIMain = MDIMain.DefInstance
@@ -118,65 +100,26 @@ Public Class CompanyScreensTests
     <Fact>
     Public Sub ToolsFeaturesOfAWindowTheUserMayNotDisplayShowsAccessDenied()
         db.Execute("HomeCo", "INSERT INTO gemSecurity (WindowID, WindowText, SecurityLevel) VALUES ('" & BELMEVEL.WID.Others.Features & "', 'Features', 0)")
-        Dim companies As New BELMEVEL.CompanyCollection
-        companies.OpenCompany("HomeCo", True)
-        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
-        Dim main As MDIMain = MDIMain.DefInstance
-        Try
-            main.Show()
-            Application.DoEvents()
-            Dim ok As Action(Of Form) = Sub(f) CType(Field(f, "ButtonOK"), Button).PerformClick()
-            Assert.Equal("BELMEVEL.UI.DlgAccessDenied", WithDialog(ok, Sub() MenuEntry(main, "&Tools", "&Features").PerformClick()))
-            Assert.Null(WithDialog(ok, Sub() MenuEntry(main, "&Tools", "&Configure").PerformClick()))
-        Finally
-            main.Hide()
-            main.Dispose()
-            Singleton.BELMEVELInstance = Nothing
-            companies.Dispose()
-        End Try
+        WithMain(Sub(main)
+                     Dim ok As Action(Of Form) = Sub(f) CType(Field(f, "ButtonOK"), Button).PerformClick()
+                     Assert.Equal("BELMEVEL.UI.DlgAccessDenied", WithDialog(ok, Sub() MenuEntry(main, "&Tools", "&Features").PerformClick()))
+                     Assert.Null(WithDialog(ok, Sub() MenuEntry(main, "&Tools", "&Configure").PerformClick()))
+                 End Sub)
     End Sub
     <Fact>
     Public Sub AltMOpensTheMastersGalleryWhoseLedgerEntryOpensTheLedgerScreenInTheMainWindowWithItsFieldsLaidOut()
-        Dim companies As New BELMEVEL.CompanyCollection
-        companies.OpenCompany("HomeCo", True)
-        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
-        Dim main As MDIMain = MDIMain.DefInstance
-        Try
-            main.Show()
-            Application.DoEvents()
-            main.GetType().GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, New Object() {New Message, Keys.Alt Or Keys.M})
-            Dim list As ListView = main.MdiChildren.OfType(Of MasterForm)().Single().Controls.OfType(Of ListView)().Single()
-            list.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "Accounts: Ledger").Selected = True
-            GetType(ListView).GetMethod("OnItemActivate", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(list, New Object() {EventArgs.Empty})
-            Dim ledger As Form = Assert.Single(main.MdiChildren, Function(f) f.GetType().Name = "frmTestLedger")
-            Assert.NotEqual(CType(Field(ledger, "Panel4"), Control).Location, CType(Field(ledger, "rdoType"), Control).Location)
-        Finally
-            main.Hide()
-            main.Dispose()
-            Singleton.BELMEVELInstance = Nothing
-            companies.Dispose()
-        End Try
+        WithMain(Sub(main)
+                     OpenGalleryEntry(Of MasterForm)(main, Keys.Alt Or Keys.M, "Accounts: Ledger")
+                     Dim ledger As Form = Assert.Single(main.MdiChildren, Function(f) f.GetType().Name = "frmTestLedger")
+                     Assert.NotEqual(CType(Field(ledger, "Panel4"), Control).Location, CType(Field(ledger, "rdoType"), Control).Location)
+                 End Sub)
     End Sub
     <Fact>
     Public Sub AltROpensTheReportsGalleryWhoseDayBookEntryOpensTheDayBookInTheMainWindow()
-        Dim companies As New BELMEVEL.CompanyCollection
-        companies.OpenCompany("HomeCo", True)
-        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
-        Dim main As MDIMain = MDIMain.DefInstance
-        Try
-            main.Show()
-            Application.DoEvents()
-            main.GetType().GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, New Object() {New Message, Keys.Alt Or Keys.R})
-            Dim list As ListView = main.MdiChildren.OfType(Of ReportForm)().Single().Controls.OfType(Of ListView)().Single()
-            list.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "DayBook").Selected = True
-            GetType(ListView).GetMethod("OnItemActivate", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(list, New Object() {EventArgs.Empty})
-            Assert.Single(main.MdiChildren, Function(f) f.GetType().Name = "frmDayBook")
-        Finally
-            main.Hide()
-            main.Dispose()
-            Singleton.BELMEVELInstance = Nothing
-            companies.Dispose()
-        End Try
+        WithMain(Sub(main)
+                     OpenGalleryEntry(Of ReportForm)(main, Keys.Alt Or Keys.R, "DayBook")
+                     Assert.Single(main.MdiChildren, Function(f) f.GetType().Name = "frmDayBook")
+                 End Sub)
     End Sub
     <Fact>
     Public Sub ViewSmartListsOpensTheBrandsListOfTheCompanyInTheMainWindow()

@@ -15,23 +15,11 @@ Public Class CompanySeedTests
 
     ''' <summary>Opens the new company SeedCo, then the master of the window ID and hands its screen to use.</summary>
     Private Shared Sub OnNewCompanysMaster(ByVal sWID As String, ByVal use As Action(Of Form))
-        Dim companies As New BELMEVEL.CompanyCollection
-        companies.OpenCompany("SeedCo", True)
-        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
-        Dim main As MDIMain = MDIMain.DefInstance
-        Try
-            main.Show()
-            Application.DoEvents()
-            Call New BELMEVEL.Masters.MasterFactory().Show(sWID)
-            Dim t As Type = BELMEVEL.Masters.MasterFactory.GetFormType(sWID)
-            use(main.MdiChildren.Single(Function(f) f.GetType() Is t))
-        Finally
-            main.Hide()
-            main.Dispose()
-            Singleton.BELMEVELInstance = Nothing
-            companies.Dispose()
-            gCompany.Database = "HomeCo"
-        End Try
+        WithMain(Sub(main)
+                     Call New BELMEVEL.Masters.MasterFactory().Show(sWID)
+                     Dim t As Type = BELMEVEL.Masters.MasterFactory.GetFormType(sWID)
+                     use(main.MdiChildren.Single(Function(f) f.GetType() Is t))
+                 End Sub, "SeedCo")
     End Sub
 
     <Fact>

@@ -37,23 +37,6 @@ Public Class MasterDataToolsTests
         Return f.Controls.Find(name, True).First(Function(c) c.Visible)
     End Function
 
-    ''' <summary>Runs action, typing each of answers into the input boxes it opens (OK) and closing the message boxes.</summary>
-    Private Shared Sub Answering(ByVal answers As Queue(Of String), ByVal action As Action)
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               Dim box As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
-                               If box Is Nothing Then Return
-                               If answers.Count = 0 Then box.Close() : Return
-                               box.Controls.OfType(Of TextBox)().Single().Text = answers.Dequeue()
-                               CType(box.AcceptButton, Button).PerformClick()
-                           End Sub
-        t.Start()
-        Try
-            action()
-        Finally
-            t.Dispose()
-        End Try
-    End Sub
 
     ''' <summary>Makes a ledger under the group on the ledger screen (Alt+C, name, Under, Ctrl+A).</summary>
     Private Shared Sub MakeLedger(ByVal name As String, ByVal group As Integer)

@@ -15,24 +15,13 @@ Public Class MasterRecordsTests
 
     ''' <summary>Opens the master of window sWID in the main window and hands its screen to use.</summary>
     Friend Shared Sub OnMaster(ByVal sWID As String, ByVal use As Action(Of Form))
-        Dim companies As New BELMEVEL.CompanyCollection
-        companies.OpenCompany("HomeCo", True)
-        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
-        Dim main As MDIMain = MDIMain.DefInstance
-        Try
-            main.Show()
-            Application.DoEvents()
-            Call New BELMEVEL.Masters.MasterFactory().Show(sWID)
-            Dim t As Type = BELMEVEL.Masters.MasterFactory.GetFormType(sWID)
-            Dim f As Form = main.MdiChildren.Single(Function(x) x.GetType() Is t)
-            Application.DoEvents()
-            use(f)
-        Finally
-            main.Hide()
-            main.Dispose()
-            Singleton.BELMEVELInstance = Nothing
-            companies.Dispose()
-        End Try
+        WithMain(Sub(main)
+                     Call New BELMEVEL.Masters.MasterFactory().Show(sWID)
+                     Dim t As Type = BELMEVEL.Masters.MasterFactory.GetFormType(sWID)
+                     Dim f As Form = main.MdiChildren.Single(Function(x) x.GetType() Is t)
+                     Application.DoEvents()
+                     use(f)
+                 End Sub)
     End Sub
 
     ''' <summary>Presses keys on f, answering Yes to every question (or message) it shows meanwhile.</summary>

@@ -115,25 +115,6 @@ Public Class MasterToolsMoreTests
         Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM tblBrand WHERE Name = 'Acme Brand'").Rows.Count)
     End Sub
 
-    ''' <summary>Runs action, typing each of answers into the input boxes it opens (OK), and closing the message boxes that follow.</summary>
-    Private Shared Sub Answering(ByVal answers As Queue(Of String), ByVal action As Action)
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               Dim box As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
-                               If box Is Nothing Then Return
-                               If answers.Count = 0 Then box.Close() : Return
-                               Dim edit As TextBox = box.Controls.OfType(Of TextBox)().Single()
-                               edit.Text = answers.Dequeue()
-                               CType(box.AcceptButton, Button).PerformClick()
-                           End Sub
-        t.Start()
-        Try
-            action()
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
-    End Sub
 
     <Fact>
     Public Sub ProjectScreenCreatesAUserDefinedFieldAndStoresItsValue()

@@ -10,22 +10,9 @@ Public Class MasterToolsTests
 
     <Fact>
     Public Sub MastersGalleryExportEntryOpensTheExcelExportScreenInTheMainWindow()
-        Dim companies As New BELMEVEL.CompanyCollection
-        companies.OpenCompany("HomeCo", True)
-        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
-        Dim main As MDIMain = MDIMain.DefInstance
-        Try
-            main.Show()
-            main.GetType().GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, New Object() {New Message, Keys.Alt Or Keys.M})
-            Dim list As ListView = main.MdiChildren.OfType(Of MasterForm)().Single().Controls.OfType(Of ListView)().Single()
-            list.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "Others: Export").Selected = True
-            GetType(ListView).GetMethod("OnItemActivate", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(list, New Object() {EventArgs.Empty})
-            Assert.Single(main.MdiChildren, Function(f) f.GetType().Name = "frmExportToExcel")
-        Finally
-            main.Hide()
-            main.Dispose()
-            Singleton.BELMEVELInstance = Nothing
-            companies.Dispose()
-        End Try
+        WithMain(Sub(main)
+                     OpenGalleryEntry(Of MasterForm)(main, Keys.Alt Or Keys.M, "Others: Export")
+                     Assert.Single(main.MdiChildren, Function(f) f.GetType().Name = "frmExportToExcel")
+                 End Sub)
     End Sub
 End Class

@@ -19,41 +19,19 @@ Public Class OtherVoucherWindowsTests
 
     ''' <summary>Runs test with the company open in the main window; a modal dialog is noted in Dialogs and closed.</summary>
     Private Sub WithMain(ByVal test As Action(Of MDIMain))
-        Dim companies As New BELMEVEL.CompanyCollection
-        companies.OpenCompany("HomeCo", True)
-        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
-        Dim main As MDIMain = MDIMain.DefInstance
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               Dim d As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
-                               If d Is Nothing Then Return
-                               Dialogs.Add(String.Join(" ", d.Controls.Cast(Of Control)().Select(Function(c) c.Text)) & " " & d.Text)
-                               Dim answer As Action(Of Form) = DialogAnswer
-                               DialogAnswer = Nothing
-                               If answer IsNot Nothing Then answer(d) Else d.Close()
-                           End Sub
-        Try
-            t.Start()
-            main.Show()
-            Application.DoEvents()
-            test(main)
-        Finally
-            t.Dispose()
-            main.Hide()
-            main.Dispose()
-            Singleton.BELMEVELInstance = Nothing
-            companies.Dispose()
-        End Try
+        Answering(Sub(d)
+                      Dialogs.Add(String.Join(" ", d.Controls.Cast(Of Control)().Select(Function(c) c.Text)) & " " & d.Text)
+                      Dim answer As Action(Of Form) = DialogAnswer
+                      DialogAnswer = Nothing
+                      If answer IsNot Nothing Then answer(d) Else d.Close()
+                  End Sub, Sub() ScreenDriving.WithMain(test))
     End Sub
 
     ''' <summary>Double-clicks the gallery's entry (Alt+T) and gives the window it opened.</summary>
     Friend Shared Function OpenFromGallery(ByVal main As MDIMain, ByVal entry As String) As Form
-        Press(main, Keys.Alt Or Keys.T)
-        Dim list As ListView = main.MdiChildren.OfType(Of TransactionForm)().Single().Controls.OfType(Of ListView)().Single()
         Dim before As Form() = main.MdiChildren
-        list.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = entry).Selected = True
-        GetType(ListView).GetMethod("OnItemActivate", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(list, New Object() {EventArgs.Empty})
-        Return main.MdiChildren.Except(before).Single()
+        OpenGalleryEntry(Of TransactionForm)(main, Keys.Alt Or Keys.T, entry)
+        Return main.MdiChildren.Except(before).Single(Function(f) TypeOf f IsNot TransactionForm)
     End Function
 
     ''' <summary>Types text into the grid's cell as a user does (edit, type, Enter); False when the grid refused it.</summary>

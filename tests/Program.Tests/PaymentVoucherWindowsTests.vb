@@ -13,27 +13,7 @@ Public Class PaymentVoucherWindowsTests
 
     ''' <summary>Runs test with the company open in the main window; a modal dialog is closed at once.</summary>
     Private Sub WithMain(ByVal test As Action(Of MDIMain))
-        Dim companies As New BELMEVEL.CompanyCollection
-        companies.OpenCompany("HomeCo", True)
-        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
-        Dim main As MDIMain = MDIMain.DefInstance
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               Dim d As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
-                               If d IsNot Nothing Then d.Close()
-                           End Sub
-        Try
-            t.Start()
-            main.Show()
-            Application.DoEvents()
-            test(main)
-        Finally
-            t.Dispose()
-            main.Hide()
-            main.Dispose()
-            Singleton.BELMEVELInstance = Nothing
-            companies.Dispose()
-        End Try
+        Answering(Sub(d) d.Close(), Sub() ScreenDriving.WithMain(test))
     End Sub
 
     ''' <summary>The lines of the vouchers matching where: kind, ledger, amount, Dr (True) / Cr.</summary>

@@ -12,19 +12,9 @@ Public Class ReportSweepTests
 
     ''' <summary>Opens report name from the gallery (its saved options) in a fresh main window and hands it to check.</summary>
     Private Shared Sub WithReport(ByVal name As String, ByVal check As Action(Of Form))
-        Dim companies As New BELMEVEL.CompanyCollection
-        companies.OpenCompany("HomeCo", True)
-        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
-        Dim main As BELMEVEL.UI.MDIMain = BELMEVEL.UI.MDIMain.DefInstance
-        Try
-            main.Show()
-            check(CType(New ReportsFactory().ShowReport(name, Nothing), Form))
-        Finally
-            main.Hide()
-            main.Dispose()
-            Singleton.BELMEVELInstance = Nothing
-            companies.Dispose()
-        End Try
+        WithMain(Sub(main)
+                     check(CType(New ReportsFactory().ShowReport(name, Nothing), Form))
+                 End Sub)
     End Sub
 
     <Fact>

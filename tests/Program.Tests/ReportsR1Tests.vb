@@ -34,21 +34,14 @@ Public Class ReportsR1Tests
         For Each r As DataRow In db.Query("ReportCo", "SELECT ID, Name FROM LEDGER").Rows
             Ledger(r("Name").ToString()) = CInt(r("ID"))
         Next
-        Dim companies As New BELMEVEL.CompanyCollection
-        companies.OpenCompany("ReportCo", True)
-        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
-        Try
-            Save(New Journal, "J-1", New Date(2025, 12, 20), "Cash", 50000D, "Capital", -50000D)
-            Save(New Payment, "P-1", New Date(2026, 12, 15), "Rent", 3000D, "Furniture", 7000D, "State Bank", -10000D)
-            Save(New Receipt, "R-1", New Date(2026, 12, 15), "State Bank", 12000D, "Ravi Traders", -12000D)
-            Save(New Journal, "J-2", New Date(2026, 12, 15), "Ravi Traders", 20000D, "Sales", -20000D)
-            Save(New Journal, "C-1", New Date(2026, 12, 10), "State Bank", 25000D, "Cash", -25000D)
-            Save(New Payment, "P-2", New Date(2026, 11, 5), "Mehta Supplies", 4000D, "Cash", -4000D)
-        Finally
-            Singleton.BELMEVELInstance = Nothing
-            companies.Dispose()
-            gCompany.Database = "HomeCo"
-        End Try
+        WithCompany(Sub()
+                        Save(New Journal, "J-1", New Date(2025, 12, 20), "Cash", 50000D, "Capital", -50000D)
+                        Save(New Payment, "P-1", New Date(2026, 12, 15), "Rent", 3000D, "Furniture", 7000D, "State Bank", -10000D)
+                        Save(New Receipt, "R-1", New Date(2026, 12, 15), "State Bank", 12000D, "Ravi Traders", -12000D)
+                        Save(New Journal, "J-2", New Date(2026, 12, 15), "Ravi Traders", 20000D, "Sales", -20000D)
+                        Save(New Journal, "C-1", New Date(2026, 12, 10), "State Bank", 25000D, "Cash", -25000D)
+                        Save(New Payment, "P-2", New Date(2026, 11, 5), "Mehta Supplies", 4000D, "Cash", -4000D)
+                    End Sub, "ReportCo")
         Return True
     End Function
 
@@ -65,20 +58,7 @@ Public Class ReportsR1Tests
 
     ''' <summary>Opens ReportCo with the main window and runs check on it; HomeCo is the company again after.</summary>
     Private Shared Sub WithMain(ByVal check As Action(Of BELMEVEL.UI.MDIMain))
-        Dim companies As New BELMEVEL.CompanyCollection
-        companies.OpenCompany("ReportCo", True)
-        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
-        Dim main As BELMEVEL.UI.MDIMain = BELMEVEL.UI.MDIMain.DefInstance
-        Try
-            main.Show()
-            check(main)
-        Finally
-            main.Hide()
-            main.Dispose()
-            Singleton.BELMEVELInstance = Nothing
-            companies.Dispose()
-            gCompany.Database = "HomeCo"
-        End Try
+        ScreenDriving.WithMain(check, "ReportCo")
     End Sub
 
     ''' <summary>Opens report name as the reports gallery does (its saved options).</summary>

@@ -66,30 +66,12 @@ Public Class ReportsR24Tests
 
     ''' <summary>Runs act with StockCo open; HomeCo is the company again after.</summary>
     Friend Shared Sub WithCompany(ByVal act As Action)
-        Dim companies As New BELMEVEL.CompanyCollection
-        companies.OpenCompany("StockCo", True)
-        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
-        Try
-            act()
-        Finally
-            Singleton.BELMEVELInstance = Nothing
-            companies.Dispose()
-            gCompany.Database = "HomeCo"
-        End Try
+        ScreenDriving.WithCompany(act, "StockCo")
     End Sub
 
     ''' <summary>Opens StockCo with the main window and runs check on it.</summary>
     Friend Shared Sub WithMain(ByVal check As Action(Of BELMEVEL.UI.MDIMain))
-        WithCompany(Sub()
-                        Dim main As BELMEVEL.UI.MDIMain = BELMEVEL.UI.MDIMain.DefInstance
-                        Try
-                            main.Show()
-                            check(main)
-                        Finally
-                            main.Hide()
-                            main.Dispose()
-                        End Try
-                    End Sub)
+        ScreenDriving.WithMain(check, "StockCo")
     End Sub
 
     ''' <summary>Opens report name as the reports gallery does (its saved options).</summary>

@@ -13,39 +13,6 @@ Public Class RestoreDeletedDataTests
         db = fixture
     End Sub
 
-    ''' <summary>Runs test in the main window of the open company.</summary>
-    Private Shared Sub WithMain(ByVal test As Action(Of MDIMain))
-        Dim companies As New BELMEVEL.CompanyCollection
-        companies.OpenCompany("HomeCo", True)
-        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
-        Dim main As MDIMain = MDIMain.DefInstance
-        Try
-            main.Show()
-            Application.DoEvents()
-            test(main)
-        Finally
-            main.Hide()
-            main.Dispose()
-            Singleton.BELMEVELInstance = Nothing
-            companies.Dispose()
-        End Try
-    End Sub
-
-    ''' <summary>Runs action, answering Yes to each question it asks meanwhile.</summary>
-    Private Shared Sub AnsweringYes(ByVal action As Action)
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               Dim q As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
-                               If q IsNot Nothing Then q.DialogResult = DialogResult.Yes
-                           End Sub
-        t.Start()
-        Try
-            action()
-        Finally
-            t.Dispose()
-        End Try
-    End Sub
-
     ''' <summary>Tools > Restore Deleted Data, on the restore type of that index, Restore All.</summary>
     Private Shared Sub RestoreAll(ByVal main As MDIMain, ByVal type As Integer)
         CType(Field(main, "bbiRestore"), DevExpress.XtraBars.BarButtonItem).PerformClick()
@@ -62,9 +29,9 @@ Public Class RestoreDeletedDataTests
                      Call New BELMEVEL.Masters.MasterFactory().Show(WID.Masters.Accounts.Ledger)
                      Dim ledger As Form = main.MdiChildren.Last(Function(f) f.GetType() Is BELMEVEL.Masters.MasterFactory.GetFormType(WID.Masters.Accounts.Ledger))
                      CType(Field(ledger, "txtName"), Control).Text = "Kept Traders"
-                     AnsweringYes(Sub() Press(ledger, Keys.Control Or Keys.A))
+                     Answering(Sub(q) q.DialogResult = DialogResult.Yes, Sub() Press(ledger, Keys.Control Or Keys.A))
                      Dim id As Object = named().Rows(0)("ID")
-                     AnsweringYes(Sub() Press(ledger, Keys.Alt Or Keys.D))
+                     Answering(Sub(q) q.DialogResult = DialogResult.Yes, Sub() Press(ledger, Keys.Alt Or Keys.D))
                      Assert.Equal(0, named().Rows.Count)
 
                      RestoreAll(main, 0)
@@ -89,7 +56,7 @@ Public Class RestoreDeletedDataTests
                      Dim voucher As New BELMEVEL.Transaction.frmVouchers(db.Query("HomeCo", "SELECT * FROM Vouchers WHERE Narration = 'Kept receipt'").Rows(0))
                      voucher.MdiParent = main
                      voucher.Show()
-                     AnsweringYes(Sub() CType(Field(voucher, "btnDelete"), Button).PerformClick())
+                     Answering(Sub(q) q.DialogResult = DialogResult.Yes, Sub() CType(Field(voucher, "btnDelete"), Button).PerformClick())
                      Assert.Equal(0, db.Query("HomeCo", lines).Rows.Count)
 
                      RestoreAll(main, 1)

@@ -15,19 +15,10 @@ Public Class ShellTests
     ''' <summary>Runs action, answering each modal dialog it opens with answer; returns the dialogs' titles.</summary>
     Private Shared Function Answering(ByVal answer As Action(Of Form), ByVal action As Action) As List(Of String)
         Dim seen As New List(Of String)
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
-                               If f Is Nothing Then Return
-                               seen.Add(f.Text)
-                               answer(f)
-                           End Sub
-        t.Start()
-        Try
-            action()
-        Finally
-            t.Dispose()
-        End Try
+        ScreenDriving.Answering(Sub(f)
+                                    seen.Add(f.Text)
+                                    answer(f)
+                                End Sub, action)
         Return seen
     End Function
 
@@ -129,16 +120,6 @@ Public Class ShellTests
     Private Shared Sub Click(ByVal c As Object)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
     End Sub
-
-    Private Shared Function MenuEntry(ByVal main As Form, ByVal ParamArray path() As String) As ToolStripMenuItem
-        Dim items As ToolStripItemCollection = main.Controls.OfType(Of DevExpress.XtraBars.BarDockControl)().SelectMany(Function(d) d.Controls.OfType(Of MenuStrip)()).First().Items
-        Dim entry As ToolStripMenuItem = Nothing
-        For Each text As String In path
-            entry = items.OfType(Of ToolStripMenuItem)().First(Function(i) i.Text = text)
-            items = entry.DropDownItems
-        Next
-        Return entry
-    End Function
 
     <Fact>
     Public Sub ToolsSecuritySetsAWindowsLevelAndAnAdministratorsPasswordGivesThePermission()

@@ -12,37 +12,21 @@ Public Class VoucherJobsTests
         db = fixture
     End Sub
 
-    ''' <summary>Runs test in the main window of the open company.</summary>
+    ''' <summary>Runs test in the main window of the open company (not shown).</summary>
     Friend Shared Sub WithMain(ByVal test As Action(Of MDIMain))
-        Dim companies As New BELMEVEL.CompanyCollection
-        companies.OpenCompany("HomeCo", True)
-        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
-        Dim main As MDIMain = MDIMain.DefInstance
-        Try
-            test(main)
-        Finally
-            main.Hide()
-            main.Dispose()
-            Singleton.BELMEVELInstance = Nothing
-            companies.Dispose()
-        End Try
+        ScreenDriving.WithMain(test, show:=False)
     End Sub
 
     ''' <summary>Runs action while answer handles each modal window that opens; the message boxes' texts seen.</summary>
     Friend Shared Function Answering(ByVal answer As Action(Of Form), ByVal action As Action) As List(Of String)
         Dim seen As New List(Of String)
         Dim handled As New HashSet(Of Form)
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
-                               If f Is Nothing OrElse Not handled.Add(f) Then Return
-                               Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                               If text IsNot Nothing Then seen.Add(CStr(text.GetValue(f)))
-                               answer(f)
-                           End Sub
-        t.Start()
-        action()
-        t.Dispose()
+        ScreenDriving.Answering(Sub(f)
+                                    If Not handled.Add(f) Then Return
+                                    Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                    If text IsNot Nothing Then seen.Add(CStr(text.GetValue(f)))
+                                    answer(f)
+                                End Sub, action)
         Return seen
     End Function
 

@@ -11,19 +11,6 @@ Public Class VoucherWindowsTests
         db = fixture
     End Sub
 
-    ''' <summary>Opens a window of the open company, as a window of its own.</summary>
-    Private Shared Sub WithCompany(ByVal test As Action)
-        Dim companies As New BELMEVEL.CompanyCollection
-        companies.OpenCompany("HomeCo", True)
-        Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
-        Try
-            test()
-        Finally
-            Singleton.BELMEVELInstance = Nothing
-            companies.Dispose()
-        End Try
-    End Sub
-
     <Fact>
     Public Sub TheVoucherListShowsTheCompanysVouchers()
         db.Execute("HomeCo", "INSERT INTO Vouchers (EntityType, VoucherNumber, VoucherDate, Amount) VALUES ('Receipt', 'VL-1', '2026-12-01', 75)")
