@@ -88,20 +88,45 @@ Public Class TransferAnalysisData
 	End Function
 
 	'get the Data
+	''' <summary>
+	''' The transfers of the options' journal type (the first stock or manufacturing journal type when none is chosen) over
+	''' the options' period: each item's production (destination lines, in) and consumption (source lines, out) with quantity,
+	''' rate and value, and the totals of both sides.
+	''' </summary>
 	Public Function GetData() As Object Implements IReportData.GetData
-		Return Nothing
+		data = New Collection.TransferAnalysis.Data With {.Rows = New Collection.TransferAnalysis.RowCollection}
+		PutTransferItemsNew2()
+		Return data
 	End Function
 
 	'get /set the Options
 	Public Property Options() As Object Implements IReportData.Options
 		Get
-			Return Nothing
+			Return DisplayOptions
 		End Get
 		Set(ByVal Value As Object)
+			DisplayOptions = CType(Value, ParamTransferAnalysis)
 		End Set
 	End Property
 
+	''' <summary>The journal type's item lines of the period (StockVoucherLines) summed by item and side, with the totals.</summary>
 	Private Sub PutTransferItemsNew2()
+		Dim db As New DBMisc
+		If DisplayOptions.JournalID = 0 Then DisplayOptions.JournalID = CInt(If(db.ExecuteQueryReturnField("SELECT MIN(VoucherType_Id) FROM VoucherType WHERE TypeOfVoucher IN (23, 26)"), 0))
+		data.VoucherTypeName = CStr(db.ExecuteQueryReturnField("SELECT Name FROM VoucherType WHERE VoucherType_Id = @p0", DisplayOptions.JournalID) & "")
+		For Each r As DataRow In db.GetDataTableSQL("SELECT StockItemsID, ItemName, SUM(CASE WHEN Direction = 1 THEN Quantity ELSE 0 END) AS InQty, SUM(CASE WHEN Direction = 1 THEN Amount ELSE 0 END) AS InValue, " &
+				"SUM(CASE WHEN Direction = -1 THEN Quantity ELSE 0 END) AS OutQty, SUM(CASE WHEN Direction = -1 THEN Amount ELSE 0 END) AS OutValue FROM StockVoucherLines " &
+				"WHERE VoucherTypesID = @p0 AND VoucherDate >= @p1 AND VoucherDate <= @p2 GROUP BY StockItemsID, ItemName ORDER BY ItemName", DisplayOptions.JournalID,
+				If(DisplayOptions.StartDate = Date.MinValue, New Date(1900, 1, 1), DisplayOptions.StartDate), If(DisplayOptions.EndDate = Date.MinValue, Date.MaxValue.Date, DisplayOptions.EndDate)).Rows
+			Dim row As New Collection.TransferAnalysis.Row With {.StockItemID = CInt(r("StockItemsID")), .StockItemName = r("ItemName").ToString(), .InQuantity = CDec(r("InQty")), .InValue = CDec(r("InValue")), .OutQuantity = CDec(r("OutQty")), .OutValue = CDec(r("OutValue"))}
+			If row.InQuantity <> 0 Then row.InEffectiveRate = Math.Round(row.InValue / row.InQuantity, 2)
+			If row.OutQuantity <> 0 Then row.OutEffectiveRate = Math.Round(row.OutValue / row.OutQuantity, 2)
+			data.Rows.Add(row)
+			data.ProductionValueQuantity += row.InQuantity
+			data.ProductionValueTotal += row.InValue
+			data.ConsumptionValueQuantity += row.OutQuantity
+			data.ConsumptionValueTotal += row.OutValue
+		Next
 	End Sub
 
 

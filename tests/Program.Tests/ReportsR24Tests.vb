@@ -64,10 +64,10 @@ Public Class ReportsR24Tests
         v.Save()
     End Sub
 
-    ''' <summary>Runs act with StockCo open; HomeCo is the company again after.</summary>
-    Friend Shared Sub WithCompany(ByVal act As Action)
+    ''' <summary>Runs act with StockCo (or company) open; HomeCo is the company again after.</summary>
+    Friend Shared Sub WithCompany(ByVal act As Action, Optional ByVal company As String = "StockCo")
         Dim companies As New BELMEVEL.CompanyCollection
-        companies.OpenCompany("StockCo", True)
+        companies.OpenCompany(company, True)
         Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
         Try
             act()
@@ -78,8 +78,8 @@ Public Class ReportsR24Tests
         End Try
     End Sub
 
-    ''' <summary>Opens StockCo with the main window and runs check on it.</summary>
-    Friend Shared Sub WithMain(ByVal check As Action(Of BELMEVEL.UI.MDIMain))
+    ''' <summary>Opens StockCo (or company) with the main window and runs check on it.</summary>
+    Friend Shared Sub WithMain(ByVal check As Action(Of BELMEVEL.UI.MDIMain), Optional ByVal company As String = "StockCo")
         WithCompany(Sub()
                         Dim main As BELMEVEL.UI.MDIMain = BELMEVEL.UI.MDIMain.DefInstance
                         Try
@@ -89,7 +89,7 @@ Public Class ReportsR24Tests
                             main.Hide()
                             main.Dispose()
                         End Try
-                    End Sub)
+                    End Sub, company)
     End Sub
 
     ''' <summary>Opens report name as the reports gallery does (its saved options).</summary>
