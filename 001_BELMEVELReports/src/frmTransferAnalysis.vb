@@ -54,10 +54,14 @@ Public Class frmTransferAnalysis
         totals.ColCount = 7
         totals.RowCount = 1
         grid.Alpha(0, 1) = "Particulars"
-        grid.ColWidth(1) = 200
-        For c As Integer = 2 To 7
-            grid.Alpha(0, c) = sides((c - 2) \ 3) & " " & figures((c - 2) Mod 3)
-            grid.Cols.Hidden(c) = Not (showSides((c - 2) \ 3) AndAlso showFigures((c - 2) Mod 3))
+        grid.ColWidths(1) = 200
+        For c As Integer = 0 To 7
+            If c > 1 Then
+                grid.Alpha(0, c) = sides((c - 2) \ 3) & " " & figures((c - 2) Mod 3)
+                grid.ColWidths(c) = 130
+                grid.Cols.Hidden(c) = Not (showSides((c - 2) \ 3) AndAlso showFigures((c - 2) Mod 3))
+            End If
+            totals.ColWidths(c) = grid.ColWidths(c)
             totals.Cols.Hidden(c) = grid.Cols.Hidden(c)
         Next
         For i As Integer = 0 To rows.Count - 1
