@@ -2388,31 +2388,33 @@ Public Overrides Sub Delete() Implements IVoucher.Delete
 #Region " Manufacturing order voucher "
     ''' <summary>
     ''' The saved voucher with that id as the manufacturing order screen shows it: the header
-    ''' fields read from its Vouchers row (columns that are missing or empty stay unset).
+    ''' fields read from its Vouchers row and its order row (NEWSTOCKITEMORDER: order number as
+    ''' ReferenceNo, the item's name, status); a missing or empty text column gives "", the others stay unset.
     ''' </summary>
     Public Sub New(ByVal iVouchersID As Integer)
         MyBase.New(Nothing, Nothing)
         VoucherID = iVouchersID
-        Dim t As DataTable = TPLUSPLUS.DB.FillDataSet("SELECT * FROM Vouchers WHERE VouchersID = @VouchersID", New Dictionary(Of String, Object) From {{"@VouchersID", iVouchersID}}).Tables(0)
+        Dim t As DataTable = TPLUSPLUS.DB.FillDataSet("SELECT v.*, o.OrderNumber AS ReferenceNo, o.Quantity, o.ProjectID, s.Name AS StockItemName, o.BatchName, o.ProcessTypeID, o.ExpiryDays, o.Status FROM Vouchers v LEFT JOIN NEWSTOCKITEMORDER o ON o.VoucherID = v.VouchersID LEFT JOIN tblStockItem s ON s.ID = o.StockItemID WHERE v.VouchersID = @VouchersID", New Dictionary(Of String, Object) From {{"@VouchersID", iVouchersID}}).Tables(0)
         If t.Rows.Count = 0 Then Exit Sub
         Dim r As DataRow = t.Rows(0)
         Dim v = Function(name As String) As Object
                     If Not t.Columns.Contains(name) OrElse IsDBNull(r(name)) Then Return Nothing
                     Return r(name)
                 End Function
-        If v("VoucherNumber") IsNot Nothing Then VoucherNumber = CStr(v("VoucherNumber"))
-        If v("Narration") IsNot Nothing Then Narration = CStr(v("Narration"))
+        VoucherNumber = v("VoucherNumber") & ""
+        Narration = v("Narration") & ""
         If v("VoucherDate") IsNot Nothing Then VouchersDate = CDate(v("VoucherDate"))
-        AttachmentName = CStr(v("AttachmentName"))
-        AttachmentDate = CStr(v("AttachmentDate"))
+        AttachmentName = v("AttachmentName") & ""
+        AttachmentDate = v("AttachmentDate") & ""
         AttachmentId = CInt(v("AttachmentID"))
-        ReferenceNo = CStr(v("ReferenceNo"))
+        ReferenceNo = v("ReferenceNo") & ""
         Quantity = CDec(v("Quantity"))
         PRJid = CInt(v("ProjectID"))
-        StockItemName = CStr(v("StockItemName"))
-        BatchName = CStr(v("BatchName"))
+        StockItemName = v("StockItemName") & ""
+        BatchName = v("BatchName") & ""
         ProcessTypeId = CInt(v("ProcessTypeID"))
-        ExpiryDays = CStr(v("ExpiryDays"))
+        ExpiryDays = v("ExpiryDays") & ""
+        Status = CInt(v("Status"))
     End Sub
 
     ''' <summary>The voucher's id (0 or less while new) and date as the order screen keeps them.</summary>

@@ -30,14 +30,14 @@ Public Class ManufacturingOrder
 
     ''' <summary>Adds the order's row.</summary>
     Public Sub Save()
-        Execute("INSERT INTO NEWSTOCKITEMORDER (VoucherID, OrderTypeID, OrderNumber, BatchName, StockItemID, ProcessTypeID, Quantity, ExpiryDays, ProjectID, Status) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?)",
-                VoucherID, VoucherType, OrderNumber, BatchName, OrderItemName, ProcessTypeId, OrderQuantity, ExpiryDays, ProjectId, CInt(MoStatus))
+        Execute("INSERT INTO NEWSTOCKITEMORDER (VoucherID, OrderTypeID, OrderNumber, BatchName, StockItemID, ProcessTypeID, Quantity, ExpiryDays, ProjectID, Status, VouchersDate) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)",
+                VoucherID, VoucherType, OrderNumber, BatchName, OrderItemName, ProcessTypeId, OrderQuantity, ExpiryDays, ProjectId, CInt(MoStatus), OrderVouchersDate)
     End Sub
 
     ''' <summary>Writes the order's fields to its row.</summary>
     Public Sub ModifyMFGOrder()
-        Execute("UPDATE NEWSTOCKITEMORDER SET OrderTypeID = ?, OrderNumber = ?, BatchName = ?, StockItemID = ?, ProcessTypeID = ?, Quantity = ?, ExpiryDays = ?, ProjectID = ? WHERE VoucherID = ?",
-                VoucherType, OrderNumber, BatchName, OrderItemName, ProcessTypeId, OrderQuantity, ExpiryDays, ProjectId, VoucherID)
+        Execute("UPDATE NEWSTOCKITEMORDER SET OrderTypeID = ?, OrderNumber = ?, BatchName = ?, StockItemID = ?, ProcessTypeID = ?, Quantity = ?, ExpiryDays = ?, ProjectID = ?, VouchersDate = ? WHERE VoucherID = ?",
+                VoucherType, OrderNumber, BatchName, OrderItemName, ProcessTypeId, OrderQuantity, ExpiryDays, ProjectId, OrderVouchersDate, VoucherID)
     End Sub
 
     ''' <summary>Writes the order's status to its row.</summary>

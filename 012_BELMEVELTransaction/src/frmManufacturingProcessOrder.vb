@@ -314,7 +314,7 @@ Partial Public Class frmManufacturingProcessOrder
         MfgOrder.BatchName = txtBatchName.Text
         MfgOrder.OrderVouchersDate = DTP_VoucherDate.Value
 
-        MfgOrder.OrderItemName = cboStockItemName.SelectedValue
+        MfgOrder.OrderItemName = cboStockItemName.ItemDataLong
         MfgOrder.OrderItemShortDescription = txtItemDescription.Text
 
         MfgOrder.ProcessTypeId = cboRoutingName.ItemDataLong
@@ -626,7 +626,7 @@ Partial Public Class frmManufacturingProcessOrder
 
     End Sub
 
-    Private Sub txtVoucherNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtVoucherNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtVoucherNo.KeyDown
         If e.KeyCode = Keys.Down Then
             SendKeys.Send("{TAB}")
         End If
@@ -646,7 +646,7 @@ Partial Public Class frmManufacturingProcessOrder
 
     End Sub
 
-    Private Sub txtOrderNumber_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtOrderNumber_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtOrderNumber.Validating
         If Me.LoadDataOnValidating = False Then Exit Sub
 
         If Me.MfgOrder.OrderNumber = txtOrderNumber.Text Then Exit Sub
@@ -657,11 +657,11 @@ Partial Public Class frmManufacturingProcessOrder
         End If
     End Sub
 
-    Private Sub txt_ReferenceNo_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txt_ReferenceNo_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txt_ReferenceNo.Validating
         If Me.mVoucher Is Nothing Then Exit Sub
     End Sub
 
-    Private Sub txtBatchName_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtBatchName_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtBatchName.Validating
         If Me.LoadDataOnValidating = False Then Exit Sub
         If MfgOrder.BatchName = txtBatchName.Text Then Exit Sub
 
@@ -671,7 +671,7 @@ Partial Public Class frmManufacturingProcessOrder
         End If
     End Sub
 
-    Private Sub txtQuantity_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtQuantity_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtQuantity.Validating
         If txtQuantity.Text <> mVoucher.Quantity Then
             hasDataManupulated = True
         End If
@@ -680,12 +680,12 @@ Partial Public Class frmManufacturingProcessOrder
     Private Sub txtExpiryDays_ProcessTabKey(ByVal forward As Boolean)
     End Sub
 
-    Private Sub txtExpiryDays_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtExpiryDays_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtExpiryDays.Validating
         If MfgOrder.ExpiryDays = txtExpiryDays.Text Then Exit Sub
         MfgOrder.ExpiryDays = txtExpiryDays.Text
     End Sub
 
-    Private Sub txtItemDescription_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtItemDescription_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtItemDescription.Validating
         If MfgOrder.OrderItemShortDescription = txtItemDescription.Text Then Exit Sub
         MfgOrder.OrderItemShortDescription = txtItemDescription.Text
     End Sub
@@ -693,7 +693,7 @@ Partial Public Class frmManufacturingProcessOrder
     Private Sub cboProject_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
     End Sub
 
-    Private Sub cboProject_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub cboProject_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cboProject.Validating
         If MfgOrder.ProjectId = CInt(cboProject.ItemData) Then Exit Sub
         MfgOrder.ProjectId = CInt(cboProject.ItemData)
     End Sub
@@ -702,12 +702,12 @@ Partial Public Class frmManufacturingProcessOrder
     End Sub
 
     'Stockitemid and a existing quantity = 0
-    Private Sub cboStockItemName_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub cboStockItemName_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cboStockItemName.Validating
         If cboStockItemName.Value Is Nothing OrElse cboStockItemName.Value Is "" Then
             'no. nothing.
         Else
-            If MfgOrder.OrderItemName = cboStockItemName.SelectedValue Then Exit Sub
-            MfgOrder.OrderItemName = cboStockItemName.SelectedValue
+            If MfgOrder.OrderItemName = cboStockItemName.ItemDataLong Then Exit Sub
+            MfgOrder.OrderItemName = cboStockItemName.ItemDataLong
         End If
 
         txtItemDescription.Text = cboStockItemName.ItemDescription
@@ -716,21 +716,21 @@ Partial Public Class frmManufacturingProcessOrder
     Private Sub cboRoutingName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
     End Sub
 
-    Private Sub cboRoutingName_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub cboRoutingName_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cboRoutingName.Validating
         If MfgOrder.ProcessTypeId = cboRoutingName.ItemDataLong Then Exit Sub
         MfgOrder.ProcessTypeId = cboRoutingName.ItemDataLong
     End Sub
 
-    Private Sub cboMOStatus_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub cboMOStatus_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cboMOStatus.Validating
         If MfgOrder.MoStatus = cboMOStatus.ItemDataLong Then Exit Sub
         MfgOrder.MoStatus = CType(cboMOStatus.ItemDataLong, eProcessStatus)
     End Sub
 
-    Private Sub DTP_VoucherDate_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DTP_VoucherDate_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles DTP_VoucherDate.GotFocus
         DTP_VoucherDate.Tag = DTP_VoucherDate.Value
     End Sub
 
-    Private Sub DTP_VoucherDate_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DTP_VoucherDate_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles DTP_VoucherDate.Validated
         If mVoucher.VouchersDate = DTP_VoucherDate.Value Then Exit Sub
         mVoucher.VouchersDate = DTP_VoucherDate.Value
     End Sub
@@ -739,7 +739,13 @@ Partial Public Class frmManufacturingProcessOrder
 
 
     Private Sub frmManufacturingProcess_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
+        FeaturesChanged()
+        FillStockItemCombo()
+        FillRoutingCombo()
+        FillMoStatusCombo()
+        FillProjectCombo()
+        If VouchersID > 0 Then LoadVoucher(CObj(VouchersID)) Else EmptyFill()
+        UpdateVoucherCurrentAction()
     End Sub
 
     Private Sub frmInvoiceEntry_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -804,13 +810,13 @@ Partial Public Class frmManufacturingProcessOrder
     End Sub
 
     ''' <summary>A voucher number is required.</summary>
-    Private Sub txtVoucherNo_Validating(ByVal sender As Object, ByVal e As CancelEventArgs)
+    Private Sub txtVoucherNo_Validating(ByVal sender As Object, ByVal e As CancelEventArgs) Handles txtVoucherNo.Validating
         mVoucher.VoucherNumber = Me.txtVoucherNo.Text
         If Me.txtVoucherNo.Text.Trim = "" Then e.Cancel = True
     End Sub
 
     ''' <summary>The narration goes to the voucher.</summary>
-    Private Sub txt_Narration_Validating(ByVal sender As Object, ByVal e As CancelEventArgs)
+    Private Sub txt_Narration_Validating(ByVal sender As Object, ByVal e As CancelEventArgs) Handles txt_Narration.Validating
         mVoucher.Narration = Me.txt_Narration.Text
     End Sub
 
@@ -826,8 +832,9 @@ Partial Public Class frmManufacturingProcessOrder
         If showMessage Then ShowSuperNotifyWindow(sUSSERMESSAGE, err.FunctionalException.ToString())
     End Sub
 
-    ''' <summary>The order takes the id of the voucher just saved.</summary>
+    ''' <summary>The order takes the id of the voucher just saved (a new order's row is added under it).</summary>
     Private Sub Setvalues()
+        If Me.VouchersID > 0 AndAlso Me.mVoucherId < 0 Then MfgOrder.VoucherID = Me.VouchersID : MfgOrder.Save()
         If Me.VouchersID > 0 Then Me.mVoucherId = Me.VouchersID
         MfgOrder.VoucherID = Me.mVoucherId
     End Sub

@@ -3,6 +3,12 @@ Imports BELMEVEL.UI
 ''' <summary>The manufacturing order window (012 frmManufacturingProcessOrder), opened from the vouchers gallery (Alt+T).</summary>
 <Collection("Company")>
 Public Class ManufacturingOrderTests
+    Private ReadOnly db As CompanyDatabaseFixture
+
+    Public Sub New(ByVal fixture As CompanyDatabaseFixture)
+        db = fixture
+    End Sub
+
     <Fact>
     Public Sub TheManufacturingOrderOpensFromTheGalleryWithTheOrdersFields()
         VoucherJobsTests.WithMain(Sub(main)
@@ -10,6 +16,43 @@ Public Class ManufacturingOrderTests
                                       Using f As Form = OtherVoucherWindowsTests.OpenFromGallery(main, "Manufacturing Order")
                                           Dim shown As String() = {"txtVoucherNo", "DTP_VoucherDate", "txtOrderNumber", "cboStockItemName", "txtQuantity", "cboRoutingName", "cboMOStatus", "txtBatchName", "txtExpiryDays", "txt_Narration"}.Where(Function(n) f.Controls.Find(n, True).Any(Function(c) c.Visible)).ToArray()
                                           Assert.Equal(10, shown.Length)
+                                      End Using
+                                  End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' An order MO-7 for 25 Oak Chairs (an item of the stock group Finished Product, the only items offered), batch B-7,
+    ''' expiring in 30 days, work in progress: saved from the window, it reopens with the same fields.
+    ''' </summary>
+    <Fact>
+    Public Sub AnOrderEnteredInTheWindowIsSavedAndReopens()
+        db.Execute("HomeCo", "INSERT INTO StockGroup (Name, ParentID) VALUES ('Finished Product', 1)")
+        db.Execute("HomeCo", "INSERT INTO tblStockItem (Name, Description, Parentgroupid) SELECT 'Oak Chair', 'Chair in oak', MAX(StockGroupID) FROM StockGroup WHERE Name = 'Finished Product'")
+        db.Execute("HomeCo", "INSERT INTO tblStockItem (Name) VALUES ('Oak Plank')")
+        ' The window's item list is kept for the session once read (another test may have opened the window).
+        BELMEVEL.Cache.CacheManager.RemoveCachedTables("NEWSTOCKITEMMASTER")
+        Dim values As Func(Of Form, String()) = Function(f) {"txtOrderNumber", "cboStockItemName", "txtQuantity", "cboMOStatus", "txtBatchName", "txtExpiryDays"}.Select(Function(n) f.Controls.Find(n, True).Single().Text).ToArray()
+        VoucherJobsTests.WithMain(Sub(main)
+                                      main.Show()
+                                      Dim id As Integer
+                                      Using f As Form = OtherVoucherWindowsTests.OpenFromGallery(main, "Manufacturing Order")
+                                          Dim items As ComboBox = CType(f.Controls.Find("cboStockItemName", True).Single(), ComboBox)
+                                          Assert.Equal({"Oak Chair"}, items.Items.Cast(Of Object)().Select(Function(i) i.ToString()).ToArray())
+                                          items.SelectedIndex = 0
+                                          CType(f.Controls.Find("cboMOStatus", True).Single(), ComboBox).SelectedIndex = 1
+                                          f.Controls.Find("txtOrderNumber", True).Single().Text = "MO-7"
+                                          f.Controls.Find("txtQuantity", True).Single().Text = "25"
+                                          f.Controls.Find("txtBatchName", True).Single().Text = "B-7"
+                                          f.Controls.Find("txtExpiryDays", True).Single().Text = "30"
+                                          CType(f, ContainerControl).ValidateChildren()
+                                          CType(f.Controls.Find("btnSave", True).Single(), Button).PerformClick()
+                                          id = CInt(db.Query("HomeCo", "SELECT MAX(VoucherID) FROM NEWSTOCKITEMORDER").Rows(0)(0))
+                                      End Using
+                                      Using reopened As New BELMEVEL.Transaction.frmManufacturingProcessOrder(id)
+                                          reopened.MdiParent = main
+                                          reopened.Show()
+                                          Assert.Equal({"MO-7", "Oak Chair", "25.0000", "Work In Progress", "B-7", "30"}, values(reopened))
+                                          Assert.Equal("Manufacturing Order (Alteration)", reopened.Text)
                                       End Using
                                   End Sub)
     End Sub

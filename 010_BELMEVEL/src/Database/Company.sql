@@ -1822,3 +1822,27 @@ GO
 -- rate and method are its LedgerInterestDetail row (BillID = the ledger's ID).
 ALTER TABLE LEDGER ADD IsInterestOn bit NULL
 GO
+-- w37 (012 manufacturing order, frmManufacturingProcessOrder / ManufacturingOrder): one order row per order
+-- voucher (its Vouchers row) with the item made, quantity, routing, batch, expiry and status (NEWSTOCKITEMORDER);
+-- the statuses an order can have (NEWMOSTATUSMASTER, as 019 eStatus names them, which the screen shows back);
+-- the routings offered (ProcessMaster, read only); the items offered are the stock items, their class the
+-- stock group they sit under (StockItemParameters.ParentId(s)); the voucher type's id, name and kind
+-- under the names the order's SQL gives them.
+CREATE TABLE NEWSTOCKITEMORDER (VoucherID int NOT NULL PRIMARY KEY, OrderTypeID int NULL, OrderNumber nvarchar(50) NULL, BatchName nvarchar(255) NULL, StockItemID int NULL, ProcessTypeID int NULL, Quantity decimal(18,4) NULL, ExpiryDays nvarchar(20) NULL, ProjectID int NULL, Status int NULL, VouchersDate datetime NULL)
+GO
+CREATE TABLE NEWMOSTATUSMASTER (MOStatusId int NOT NULL PRIMARY KEY, MOStatus nvarchar(50) NULL)
+GO
+INSERT INTO NEWMOSTATUSMASTER (MOStatusId, MOStatus) VALUES (1, 'Not Started'), (2, 'Work In Progress'), (3, 'Completed'), (4, 'Cancelled'), (5, 'Hold')
+GO
+CREATE TABLE ProcessMaster (ProcessTypeID int IDENTITY(1,1) NOT NULL PRIMARY KEY, ProcessName nvarchar(255) NULL)
+GO
+CREATE VIEW NEWSTOCKITEMMASTER AS SELECT ID AS StockItemID, Name AS StockItemName, Description, Parentgroupid AS StockItemClassID FROM tblStockItem
+GO
+CREATE VIEW STOCKITEMCLASS AS SELECT StockGroupID AS StockItemClassID, Name AS StockItemClassName FROM StockGroup
+GO
+ALTER TABLE VoucherType ADD VoucherTypeID AS (VoucherType_Id)
+GO
+ALTER TABLE VoucherType ADD VoucherTypeName AS CAST(Name AS nvarchar(255))
+GO
+ALTER TABLE VoucherType ADD ParentType AS (TypeOfVoucher)
+GO
