@@ -187,7 +187,7 @@ Partial Public Class frmManufacturingProcessOrder
             mVoucher.VouchersDate = .DTP_VoucherDate.Value
 
             .cboMOStatus.ReadOnly = False
-            .cboMOStatus.SelectedValue = 1
+            .cboMOStatus.ItemDataLong = 1
             .txtQuantity.Text = "1"
             .cboProject.Visible = False
 
@@ -544,6 +544,8 @@ Partial Public Class frmManufacturingProcessOrder
                 End If
 
                 dt = Me.mVoucher.GetEmptyVoucherDetails
+                dt.Columns.Add("MONumber", GetType(String)).DefaultValue = Me.mVoucher.VoucherNumber
+                dt.Rows.Add(dt.NewRow())
 
                 MyBase.SaveMasterTime = False
                 MyBase.SaveMaster("MONumber", dt)

@@ -21,8 +21,8 @@ Public Class ManufacturingOrderTests
     End Sub
 
     ''' <summary>
-    ''' An order MO-7 for 25 Oak Chairs (an item of the stock group Finished Product, the only items offered), batch B-7,
-    ''' expiring in 30 days, work in progress: saved from the window, it reopens with the same fields.
+    ''' Order 7 (order number MO-7) for 25 Oak Chairs (an item of the stock group Finished Product, the only items offered), batch B-7,
+    ''' expiring in 30 days, moved from Not Started to Work In Progress: saved from the window, it reopens with the same fields.
     ''' </summary>
     <Fact>
     Public Sub AnOrderEnteredInTheWindowIsSavedAndReopens()
@@ -31,7 +31,7 @@ Public Class ManufacturingOrderTests
         db.Execute("HomeCo", "INSERT INTO tblStockItem (Name) VALUES ('Oak Plank')")
         ' The window's item list is kept for the session once read (another test may have opened the window).
         BELMEVEL.Cache.CacheManager.RemoveCachedTables("NEWSTOCKITEMMASTER")
-        Dim values As Func(Of Form, String()) = Function(f) {"txtOrderNumber", "cboStockItemName", "txtQuantity", "cboMOStatus", "txtBatchName", "txtExpiryDays"}.Select(Function(n) f.Controls.Find(n, True).Single().Text).ToArray()
+        Dim values As Func(Of Form, String()) = Function(f) {"txtVoucherNo", "txtOrderNumber", "cboStockItemName", "txtQuantity", "cboMOStatus", "txtBatchName", "txtExpiryDays"}.Select(Function(n) f.Controls.Find(n, True).Single().Text).ToArray()
         VoucherJobsTests.WithMain(Sub(main)
                                       main.Show()
                                       Dim id As Integer
@@ -39,7 +39,10 @@ Public Class ManufacturingOrderTests
                                           Dim items As ComboBox = CType(f.Controls.Find("cboStockItemName", True).Single(), ComboBox)
                                           Assert.Equal({"Oak Chair"}, items.Items.Cast(Of Object)().Select(Function(i) i.ToString()).ToArray())
                                           items.SelectedIndex = 0
-                                          CType(f.Controls.Find("cboMOStatus", True).Single(), ComboBox).SelectedIndex = 1
+                                          Dim status As ComboBox = CType(f.Controls.Find("cboMOStatus", True).Single(), ComboBox)
+                                          Assert.Equal("Not Started", status.Text)
+                                          status.SelectedIndex = 1
+                                          f.Controls.Find("txtVoucherNo", True).Single().Text = "7"
                                           f.Controls.Find("txtOrderNumber", True).Single().Text = "MO-7"
                                           f.Controls.Find("txtQuantity", True).Single().Text = "25"
                                           f.Controls.Find("txtBatchName", True).Single().Text = "B-7"
@@ -51,7 +54,7 @@ Public Class ManufacturingOrderTests
                                       Using reopened As New BELMEVEL.Transaction.frmManufacturingProcessOrder(id)
                                           reopened.MdiParent = main
                                           reopened.Show()
-                                          Assert.Equal({"MO-7", "Oak Chair", "25.0000", "Work In Progress", "B-7", "30"}, values(reopened))
+                                          Assert.Equal({"7", "MO-7", "Oak Chair", "25.0000", "Work In Progress", "B-7", "30"}, values(reopened))
                                           Assert.Equal("Manufacturing Order (Alteration)", reopened.Text)
                                       End Using
                                   End Sub)
