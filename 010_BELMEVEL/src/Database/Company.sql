@@ -1846,3 +1846,15 @@ ALTER TABLE VoucherType ADD VoucherTypeName AS CAST(Name AS nvarchar(255))
 GO
 ALTER TABLE VoucherType ADD ParentType AS (TypeOfVoucher)
 GO
+-- w37 (001 frmMfgOrderComparision, "Production (MFGJRNL): Cost Comparision Report"): the orders (all work-in-progress
+-- ones, status 2, when @AllWIP is set) with what the manufacturing journals (kind 26) made of the order's item from the
+-- order's date (their inward item lines: quantity, cost); a journal names no order, so they meet by item and date.
+CREATE PROCEDURE prdcfgratRPTTPP_Mfg_Order_Comparision @nLANGID int, @AllWIP int, @AllDetails int, @Users int
+AS
+SELECT o.OrderNumber, o.VouchersDate, s.Name AS StockItemName, o.Quantity,
+ (SELECT SUM(l.Quantity) FROM StockVoucherLines l WHERE l.Kind = 26 AND l.Direction = 1 AND l.StockItemsID = o.StockItemID AND l.VoucherDate >= o.VouchersDate) AS ProducedQuantity,
+ (SELECT SUM(l.Amount) FROM StockVoucherLines l WHERE l.Kind = 26 AND l.Direction = 1 AND l.StockItemsID = o.StockItemID AND l.VoucherDate >= o.VouchersDate) AS ProducedAmount
+FROM NEWSTOCKITEMORDER o LEFT JOIN tblStockItem s ON s.ID = o.StockItemID
+WHERE @AllWIP = 0 OR o.Status = 2
+ORDER BY o.OrderNumber
+GO
