@@ -166,6 +166,15 @@ Imports DevExpress.XtraTreeList
             Throw New BELMEVELReportException("There is no Data For these Order")
             Exit Sub
         End If
+        ' One column per field of the result and one node per order.
+        Me.tv.ClearNodes()
+        Me.tv.ClearColumns()
+        For Each col As DataColumn In ds.Tables(0).Columns
+            Me.tv.Columns.Add().Caption = col.ColumnName
+        Next
+        For Each row As DataRow In ds.Tables(0).Rows
+            Me.tv.AppendNode(row.ItemArray, Nothing)
+        Next
 
     End Sub
 

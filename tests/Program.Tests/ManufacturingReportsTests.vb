@@ -41,9 +41,10 @@ Public Class ManufacturingReportsTests
                                                                                    Sub()
                                                                                        Using report As Form = ReportsR24Tests.Open("MfgOrderComparision")
                                                                                            Application.DoEvents()
-                                                                                           Dim ds As DataSet = CType(Field(report, "ds"), DataSet)
-                                                                                           Dim row As DataRow = ds.Tables(0).Select("OrderNumber = 'MO-21'").Single()
-                                                                                           Assert.Equal("Pine Desk 10 4 600", String.Format("{0} {1:0} {2:0} {3:0}", row("StockItemName"), row("Quantity"), row("ProducedQuantity"), row("ProducedAmount")))
+                                                                                           Dim tv As DevExpress.XtraTreeList.TreeList = CType(Field(report, "tv"), DevExpress.XtraTreeList.TreeList)
+                                                                                           Assert.Equal({"OrderNumber", "VouchersDate", "StockItemName", "Quantity", "ProducedQuantity", "ProducedAmount"}, tv.Columns.Cast(Of DevExpress.XtraTreeList.Columns.TreeListColumn)().Select(Function(c) c.Caption).ToArray())
+                                                                                           Dim row As DevExpress.XtraTreeList.Nodes.TreeListNode = tv.Nodes.Cast(Of DevExpress.XtraTreeList.Nodes.TreeListNode)().Single(Function(n) n.Text = "MO-21")
+                                                                                           Assert.Equal("Pine Desk 10 4 600", String.Format("{0} {1:0} {2:0} {3:0}", row.GetValue(2), row.GetValue(3), row.GetValue(4), row.GetValue(5)))
                                                                                        End Using
                                                                                    End Sub))
                                   End Sub)
