@@ -19,7 +19,7 @@ Partial Public Class frmReorderLevel
     Private Sub frmReorderLevel_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         dtID = New DataTable()
         dtID.Columns.Add("ID")
-        dtID.Columns.Add("Row")
+        dtID.Columns.Add("Row", GetType(Integer))
         InternalSave()
 
         Me.CreateDataEntry()
