@@ -290,7 +290,7 @@ Public Class ReportsR24Tests
                  End Sub)
         timer.Dispose()
         Assert.Empty(failed)
-        ' The manufacturing reports' own notes: no layout file (7524.ds) and no order procedure, which nothing writes.
+        ' The manufacturing reports' own notes: no layout file (7524.ds), which nothing writes, and no manufacturing order in StockCo.
         Assert.Equal({"WARNING SETUP", "MFG Order Process Details"}, messages)
     End Sub
 

@@ -1846,7 +1846,7 @@ ALTER TABLE VoucherType ADD VoucherTypeName AS CAST(Name AS nvarchar(255))
 GO
 ALTER TABLE VoucherType ADD ParentType AS (TypeOfVoucher)
 GO
--- w37 (001 frmMfgOrderComparision, "Production (MFGJRNL): Cost Comparision Report"): the orders (all work-in-progress
+-- The order comparison (001 frmMfgOrderComparision, "Production (MFGJRNL): Cost Comparision Report"): the orders (all work-in-progress
 -- ones, status 2, when @AllWIP is set) with what the manufacturing journals (kind 26) made of the order's item from the
 -- order's date (their inward item lines: quantity, cost); a journal names no order, so they meet by item and date.
 CREATE PROCEDURE prdcfgratRPTTPP_Mfg_Order_Comparision @nLANGID int, @AllWIP int, @AllDetails int, @Users int
