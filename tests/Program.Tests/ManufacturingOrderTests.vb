@@ -26,7 +26,6 @@ Public Class ManufacturingOrderTests
     ''' </summary>
     <Fact>
     Public Sub AnOrderEnteredInTheWindowIsSavedAndReopens()
-        db.Execute("HomeCo", "INSERT INTO StockGroup (Name, ParentID) VALUES ('Finished Product', 1)")
         db.Execute("HomeCo", "INSERT INTO tblStockItem (Name, Description, Parentgroupid) SELECT 'Oak Chair', 'Chair in oak', MAX(StockGroupID) FROM StockGroup WHERE Name = 'Finished Product'")
         db.Execute("HomeCo", "INSERT INTO tblStockItem (Name) VALUES ('Oak Plank')")
         ' The window's item list is kept for the session once read (another test may have opened the window).

@@ -13,7 +13,7 @@ Public Class ManufacturingReportsTests
 
     <Fact>
     Public Sub TheOrderComparisonSetsTheOrderAgainstWhatTheJournalsMadeOfItsItem()
-        db.Execute("HomeCo", "INSERT INTO StockGroup (Name, ParentID) VALUES ('Finished Product', 1)", "INSERT INTO tblGodown (Name) VALUES ('Joinery')", "INSERT INTO tblStockItem (Name) VALUES ('Pine Board')")
+        db.Execute("HomeCo", "INSERT INTO tblGodown (Name) VALUES ('Joinery')", "INSERT INTO tblStockItem (Name) VALUES ('Pine Board')")
         db.Execute("HomeCo", "INSERT INTO tblStockItem (Name, Parentgroupid) SELECT 'Pine Desk', MAX(StockGroupID) FROM StockGroup WHERE Name = 'Finished Product'")
         BELMEVEL.Cache.CacheManager.RemoveCachedTables("NEWSTOCKITEMMASTER")
         Dim messages As New List(Of String)

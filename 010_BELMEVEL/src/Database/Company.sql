@@ -1840,6 +1840,9 @@ CREATE VIEW NEWSTOCKITEMMASTER AS SELECT ID AS StockItemID, Name AS StockItemNam
 GO
 CREATE VIEW STOCKITEMCLASS AS SELECT StockGroupID AS StockItemClassID, Name AS StockItemClassName FROM StockGroup
 GO
+-- The class whose items the order offers (frmManufacturingProcessOrder sFIN_PRODUCT): a stock group of every new company.
+INSERT INTO StockGroup (Name, ParentID) VALUES ('Finished Product', 1)
+GO
 ALTER TABLE VoucherType ADD VoucherTypeID AS (VoucherType_Id)
 GO
 ALTER TABLE VoucherType ADD VoucherTypeName AS CAST(Name AS nvarchar(255))
