@@ -211,8 +211,9 @@ Partial Public Class frmManufacturingJournal
     End Function
     Private Sub DisplayNewVoucherNumber()
     End Sub
+    ''' <summary>The serial numbers of an item kept by serial number (frmSerialNo.Display); False when the window was left.</summary>
     Private Function DisplaySerialNoForm(ByVal IA As InventoryAllocation) As Boolean
-
+        Return frmSerialNo.Display(IA, MfgJournal, Nothing, DTP_VoucherDate.Value)
     End Function
     Private Sub DisplayUnitsForm(ByVal IA As InventoryAllocation)
 
@@ -338,6 +339,7 @@ Partial Public Class frmManufacturingJournal
             Return False
         End If
         FillInventoryINObject()
+        If Not DisplaySerialNoForm(mInventoryINobject) Then Return False
         With MfgJournal
             .VoucherTypeID = VoucherTypeID
             .VoucherDate = DTP_VoucherDate.Value
@@ -348,8 +350,10 @@ Partial Public Class frmManufacturingJournal
             For r As Integer = 1 To grd1.RowCount
                 Dim IA As InventoryAllocation = GetInventoryOUTObject(r)
                 If IA Is Nothing Then Continue For
+                Dim serials As String() = frmSerialNo.SerialNames(IA)
                 IA.List_BatchAllocations.Clear()
                 IA.List_BatchAllocations.Add(New BatchAllocation With {.BatchName = DRADEREL.CConst_DefaultPrimaryBatchname, .GodownName = cboGodownList.Text, .Quantity = IA.ActualQty, .ActualQuantity = IA.ActualQty, .Rate = IA.Rate, .Amount = IA.Amount})
+                frmSerialNo.Restore(IA, serials)
                 .InventoryAllocations.Add(IA)
             Next
         End With
@@ -435,6 +439,7 @@ Partial Public Class frmManufacturingJournal
         txt_Qty.Text = String.Empty
         cboBatchList.Text = String.Empty
         GridLoad1(False)
+        mInventoryINobject = Nothing
         FillItemDetails(MfgJournal)
         GridTotal()
     End Sub
@@ -442,6 +447,7 @@ Partial Public Class frmManufacturingJournal
     End Sub
     ''' <summary>The product made as the journal's inward line: item, quantity, godown and batch, valued at the components' total.</summary>
     Private Sub FillInventoryINObject()
+        Dim serials As String() = If(mInventoryINobject Is Nothing, New String() {}, frmSerialNo.SerialNames(mInventoryINobject))
         Dim total As Decimal = 0
         For r As Integer = 1 To grd1.RowCount
             total += grd1.GetDecimal(r, eCol.Amount)
@@ -453,6 +459,7 @@ Partial Public Class frmManufacturingJournal
         IA.Quantity = IA.ActualQty
         IA.Rate = Math.Round(total / IA.ActualQty, 2)
         IA.List_BatchAllocations.Add(New BatchAllocation With {.BatchName = If(cboBatchList.Text = String.Empty, DRADEREL.CConst_DefaultPrimaryBatchname, cboBatchList.Text), .GodownName = cboGodownList.Text, .Quantity = IA.ActualQty, .ActualQuantity = IA.ActualQty, .Rate = IA.Rate, .Amount = total})
+        frmSerialNo.Restore(IA, serials)
     End Sub
 
     ''' <summary>
@@ -572,6 +579,7 @@ Partial Public Class frmManufacturingJournal
             IA.Amount = IA.ActualQty * IA.Rate
             grd1.SetText(dRow, eCol.Amount, IA.Amount.ToString("0.00"))
         End If
+        If dCol = eCol.Quantity AndAlso Not DisplaySerialNoForm(IA) Then Return False
         GridTotal()
         Return True
     End Function

@@ -745,8 +745,10 @@ Partial Public Class frmPOS
             Next
             Dim sales As New AccountingAllocation With {.LedgerID = CInt(salesLedger(0)("ID")), .LedgerName = CStr(salesLedger(0)("Name")), .IsDeemedPositive = False}
             For Each IA As InventoryAllocation In mItems.Values
+                Dim serials As String() = frmSerialNo.SerialNames(IA)
                 If cbo_Godown.SelectedIndex >= 0 Then IA.BatchAllocations.Clear()
                 FillDefaultBatchAllocationsList(IA)
+                frmSerialNo.Restore(IA, serials)
                 If cbo_Godown.SelectedIndex >= 0 Then IA.BatchAllocations(0).GodownName = cbo_Godown.Text
                 sales.List_InventoryAllocations.Add(IA)
                 sales.Amount += IA.Amount
@@ -899,6 +901,7 @@ Partial Public Class frmPOS
         IA.Discount = grd.GetDecimal(dRow, eCol.Discount)
         IA.Amount = Decimal.Round(IA.BilledQuantity * IA.Rate * (1 - IA.Discount / 100), DRADEREL.Globals.CurrencyRoundOffNumber)
         grd.SetText(dRow, eCol.Amount, IA.Amount.ToString("0.00"))
+        If dCol = eCol.ActualQty AndAlso Not DisplaySerialNoForm(IA) Then Return False
         ShowTotal()
         Return True
     End Function
@@ -919,7 +922,9 @@ Partial Public Class frmPOS
 
     End Function
 
+    ''' <summary>The serial numbers of an item kept by serial number (frmSerialNo.Display); False when the window was left.</summary>
     Private Function DisplaySerialNoForm(ByVal IA As InventoryAllocation) As Boolean
+        Return frmSerialNo.Display(IA, voucher, Nothing, VoucherDate)
     End Function
 
 

@@ -351,7 +351,9 @@ Public Class frmPhysicalStock
 
 
         If CDec(grd.Rows(rowIndex + 1).Cells(eCol.Quantity).Value) <> 0 Then
-
+            If IA.List_BatchAllocations.Count = 0 Then IA.List_BatchAllocations.Add(BA)
+            frmSerialNo.Display(IA, PhysicalStock, Nothing, DTP_VoucherDate.Value)
+            Exit Sub ' the batch check below reads BatchMaster, which Company.sql lacks
         End If
 
         IA.Amount = grd.Rows(rowIndex + 1).Cells(eCol.Amount).Value
@@ -849,6 +851,7 @@ Public Class frmPhysicalStock
                     .Amount = IA.Amount
                     .Rate = IA.Rate
                 End With
+                If colIndex = eCol.Quantity AndAlso IA.ActualQuantity <> 0 Then DisplaySerialNoForm(IA.BatchAllocationList(0), IA)
         End Select
         IsVoucherModified = True
         Return True

@@ -44,6 +44,12 @@ Public Class frmSerialNo : Inherits Global.BELMEVEL.Masters.frmSerialNo : Implem
         End Using
     End Function
 
+    ''' <summary>Puts the serial numbers a line held (names) in its first batch allocation once a save has rebuilt its batches.</summary>
+    Friend Shared Sub Restore(ByVal IA As InventoryAllocation, ByVal names As String())
+        Dim numbers As SerialNumbers = CType(CType(IA.List_BatchAllocations(0), BatchAllocation).List_SerialNo, SerialNumbers)
+        If numbers.Count = 0 Then Array.ForEach(names, Sub(n) numbers.Add(New SerialNumber(n)))
+    End Sub
+
     Private Sub frmSerialNo_Accept(ByVal sender As Object, ByRef e As System.ComponentModel.CancelEventArgs) Handles MyBase.Accept
         Dim IA As InventoryAllocation = Parameters.IA
         If IA.List_BatchAllocations.Count = 0 Then IA.List_BatchAllocations.Add(New BatchAllocation With {.Quantity = IA.Quantity, .Rate = IA.Rate, .Amount = IA.Amount})

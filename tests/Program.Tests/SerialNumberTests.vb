@@ -23,6 +23,36 @@ Public Class SerialNumberTests
         Assert.True(g.CurrentCell.ConfirmChanges(), text)
     End Sub
 
+    ''' <summary>Answers each serial number window with the next of numbers (typed in its rows, then OK) and notes each window's name; other windows are closed.</summary>
+    Private Shared Function Typing(ByVal opened As List(Of String), ByVal ParamArray numbers As String()()) As Action(Of Form)
+        Dim queued As New Queue(Of String())(numbers)
+        Return Sub(f)
+                   opened.Add(f.GetType().Name)
+                   If f.GetType().Name <> "frmSerialNo" Then f.Close() : Return
+                   Dim names As String() = queued.Dequeue()
+                   f.BeginInvoke(New Action(Sub()
+                                                For i As Integer = 0 To names.Length - 1
+                                                    Type(CType(Field(f, "grd"), GridExtensions.DataEntryGrid), i + 1, 2, names(i))
+                                                Next
+                                                CType(Field(f, "ButtonOK"), Button).PerformClick()
+                                            End Sub))
+               End Sub
+    End Function
+
+    ''' <summary>The serial numbers saved under the batch lines of the vouchers matching where (on Vouchers v).</summary>
+    Private Function Saved(ByVal where As String) As String()
+        Return db.Query("HomeCo", "SELECT s.Name FROM BatchSerialNumbers s INNER JOIN BatchAllocations b ON b.BatchAllocationsID = s.BatchAllocationsID INNER JOIN Vouchers v ON v.VouchersID = b.VouchersID WHERE " & where & " ORDER BY s.Name").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray()
+    End Function
+
+    ''' <summary>Opens the saved voucher matching where (on Vouchers v) in the window of its kind, as the voucher list does, and saves it again.</summary>
+    Private Sub ReopenAndSave(ByVal main As Form, ByVal where As String)
+        Using reopened As Form = BELMEVEL.Transaction.frmVouchers.ForRow(db.Query("HomeCo", "SELECT v.VouchersID, v.VoucherTypesID, v.EntityType FROM Vouchers v WHERE " & where).Rows(0))
+            reopened.MdiParent = main
+            reopened.Show()
+            CType(reopened.Controls.Find("btnSave", True).Single(), Button).PerformClick()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ASerialNumberedItemsLineTakesItsSerialNumbersWhichAreSavedAndReloadedWithTheVoucher()
         db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Serial Buyer')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Serial Sales', 230)",
@@ -90,35 +120,94 @@ Public Class SerialNumberTests
     Public Sub AStockJournalLineOfASerialNumberedItemTakesItsSerialNumbersWhichAreSavedAndReloaded()
         db.Execute("HomeCo", "INSERT INTO tblStockItem (Name, TrackSerialNumbers) VALUES ('Router SN', 1)", "INSERT INTO tblGodown (Name) VALUES ('SN Store')")
         Dim opened As New List(Of String)
-        Dim serials As String = "SELECT s.Name FROM BatchSerialNumbers s INNER JOIN BatchAllocations b ON b.BatchAllocationsID = s.BatchAllocationsID INNER JOIN Vouchers v ON v.VouchersID = b.VouchersID WHERE v.Reference = 'SN-MOVE' ORDER BY s.Name"
         VoucherJobsTests.WithMain(Sub(main)
                                       main.Show()
-                                      VoucherJobsTests.Answering(Sub(f)
-                                                                     opened.Add(f.GetType().Name)
-                                                                     If f.GetType().Name <> "frmSerialNo" Then f.Close() : Return
-                                                                     f.BeginInvoke(New Action(Sub()
-                                                                                                  Dim g As GridExtensions.DataEntryGrid = CType(Field(f, "grd"), GridExtensions.DataEntryGrid)
-                                                                                                  Type(g, 1, 2, "R-1") : Type(g, 2, 2, "R-2")
-                                                                                                  CType(Field(f, "ButtonOK"), Button).PerformClick()
-                                                                                              End Sub))
+                                      VoucherJobsTests.Answering(Typing(opened, {"R-1", "R-2"}), Sub()
+                                                                                                      Dim journal As Form = OtherVoucherWindowsTests.OpenFromGallery(main, "Stock Journal")
+                                                                                                      journal.Controls.Find("txt_ReferenceNo", True).Single().Text = "SN-MOVE"
+                                                                                                      OtherVoucherWindowsTests.Enter(journal, "grd1", 4, 1, "Router SN")
+                                                                                                      OtherVoucherWindowsTests.Enter(journal, "grd1", 4, 2, "SN Store")
+                                                                                                      Assert.True(OtherVoucherWindowsTests.Enter(journal, "grd1", 4, 6, "2"))
+                                                                                                      OtherVoucherWindowsTests.Enter(journal, "grd1", 4, 7, "300")
+                                                                                                      CType(journal.Controls.Find("btnSave", True).Single(), Button).PerformClick()
+                                                                                                      Assert.Equal(New String() {"R-1", "R-2"}, Saved("v.Reference = 'SN-MOVE'"))
+                                                                                                      ReopenAndSave(main, "v.Reference = 'SN-MOVE'")
+                                                                                                  End Sub)
+                                  End Sub)
+        Assert.Equal(New String() {"frmSerialNo"}, opened.ToArray())
+        Assert.Equal(New String() {"R-1", "R-2"}, Saved("v.Reference = 'SN-MOVE'"))
+    End Sub
+    <Fact>
+    Public Sub AManufacturingJournalAsksTheSerialNumbersOfItsComponentAndProductAndKeepsThemWhenReopened()
+        db.Execute("HomeCo", "INSERT INTO tblStockItem (Name, TrackSerialNumbers) VALUES ('Motor SN', 1), ('Drone SN', 1)", "INSERT INTO tblGodown (Name) VALUES ('Drone Shop')")
+        Dim opened As New List(Of String)
+        VoucherJobsTests.WithMain(Sub(main)
+                                      main.Show()
+                                      VoucherJobsTests.Answering(Typing(opened, {"M-1", "M-2"}, {"D-1"}), Sub()
+                                                                                                              Dim f As Form = OtherVoucherWindowsTests.OpenFromGallery(main, "Manufacturing Journal")
+                                                                                                              f.Controls.Find("txt_ReferenceNo", True).Single().Text = "SN-MFG"
+                                                                                                              CType(f.Controls.Find("cboProductList", True).Single(), ComboBox).Text = "Drone SN"
+                                                                                                              CType(f.Controls.Find("cboGodownList", True).Single(), ComboBox).Text = "Drone Shop"
+                                                                                                              f.Controls.Find("txt_Qty", True).Single().Text = "1"
+                                                                                                              OtherVoucherWindowsTests.Enter(f, "grd1", 1, 11, "Motor SN")
+                                                                                                              Assert.True(OtherVoucherWindowsTests.Enter(f, "grd1", 1, 12, "2"))
+                                                                                                              OtherVoucherWindowsTests.Enter(f, "grd1", 1, 13, "400")
+                                                                                                              CType(f.Controls.Find("btnSave", True).Single(), Button).PerformClick()
+                                                                                                              Assert.Equal(New String() {"D-1", "M-1", "M-2"}, Saved("v.Reference = 'SN-MFG'"))
+                                                                                                              ReopenAndSave(main, "v.Reference = 'SN-MFG'")
+                                                                                                          End Sub)
+                                  End Sub)
+        Assert.Equal(New String() {"frmSerialNo", "frmSerialNo"}, opened.ToArray())
+        Assert.Equal(New String() {"D-1", "M-1", "M-2"}, Saved("v.Reference = 'SN-MFG'"))
+    End Sub
+
+    <Fact>
+    Public Sub APhysicalStockLineOfASerialNumberedItemTakesItsSerialNumbersWhichAreSavedAndReloaded()
+        db.Execute("HomeCo", "INSERT INTO tblStockItem (Name, TrackSerialNumbers) VALUES ('Scanner SN', 1)", "INSERT INTO tblGodown (Name) VALUES ('Count Room')")
+        Dim opened As New List(Of String)
+        VoucherJobsTests.WithMain(Sub(main)
+                                      main.Show()
+                                      VoucherJobsTests.Answering(Typing(opened, {"S-1", "S-2"}), Sub()
+                                                                                                      Dim f As Form = OtherVoucherWindowsTests.OpenFromGallery(main, "Physical Stock")
+                                                                                                      f.Controls.Find("txt_Narration", True).Single().Text = "SN count"
+                                                                                                      OtherVoucherWindowsTests.Enter(f, "grd", 1, 2, "Scanner SN")
+                                                                                                      OtherVoucherWindowsTests.Enter(f, "grd", 1, 3, "Count Room")
+                                                                                                      Assert.True(OtherVoucherWindowsTests.Enter(f, "grd", 1, 7, "2"))
+                                                                                                      OtherVoucherWindowsTests.Enter(f, "grd", 1, 8, "900")
+                                                                                                      CType(f.Controls.Find("btnSave", True).Single(), Button).PerformClick()
+                                                                                                      Assert.Equal(New String() {"S-1", "S-2"}, Saved("v.Narration = 'SN count' AND b.GodownName = 'Count Room'"))
+                                                                                                      ReopenAndSave(main, "v.Narration = 'SN count'")
+                                                                                                  End Sub)
+                                  End Sub)
+        Assert.Equal(New String() {"frmSerialNo"}, opened.ToArray())
+        Assert.Equal(New String() {"S-1", "S-2"}, Saved("v.Narration = 'SN count' AND b.GodownName = 'Count Room'"))
+    End Sub
+
+    <Fact>
+    Public Sub APOSBillLineOfASerialNumberedItemTakesItsSerialNumbersWhichAreSavedAndReloaded()
+        db.Execute("HomeCo", "INSERT INTO tblStockItem (Name, TrackSerialNumbers) VALUES ('Camera SN', 1)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('SN Counter', 230)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('SN Till', 210)", "INSERT INTO tblTender (Name, LedgerID) SELECT 'SN tender', ID FROM LEDGER WHERE Name = 'SN Till'")
+        Dim opened As New List(Of String)
+        Dim serials As Action(Of Form) = Typing(opened, {"C-1"})
+        VoucherJobsTests.WithMain(Sub(main)
+                                      main.Show()
+                                      VoucherJobsTests.Answering(Sub(d)
+                                                                     If d.GetType().Name = "frmSerialNo" Then serials(d) : Return
+                                                                     Dim tenders As GridExtensions.DataEntryGrid = CType(Field(d, "grd"), GridExtensions.DataEntryGrid)
+                                                                     Type(tenders, Enumerable.Range(1, tenders.RowCount).Single(Function(r) tenders(r, 1).Text = "SN tender"), 3, "500")
+                                                                     CType(Field(d, "btnAccept"), Button).PerformClick()
                                                                  End Sub, Sub()
-                                                                              Dim journal As Form = OtherVoucherWindowsTests.OpenFromGallery(main, "Stock Journal")
-                                                                              journal.Controls.Find("txt_ReferenceNo", True).Single().Text = "SN-MOVE"
-                                                                              OtherVoucherWindowsTests.Enter(journal, "grd1", 4, 1, "Router SN")
-                                                                              OtherVoucherWindowsTests.Enter(journal, "grd1", 4, 2, "SN Store")
-                                                                              Assert.True(OtherVoucherWindowsTests.Enter(journal, "grd1", 4, 6, "2"))
-                                                                              OtherVoucherWindowsTests.Enter(journal, "grd1", 4, 7, "300")
-                                                                              CType(journal.Controls.Find("btnSave", True).Single(), Button).PerformClick()
-                                                                              Assert.Equal(New String() {"R-1", "R-2"}, db.Query("HomeCo", serials).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray())
-                                                                              ' Reopened and saved again, the line keeps its numbers.
-                                                                              Using reopened As New BELMEVEL.Transaction.frmStockJournal(CInt(db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Reference = 'SN-MOVE'").Rows(0)(0)))
-                                                                                  reopened.MdiParent = main
-                                                                                  reopened.Show()
-                                                                                  CType(reopened.Controls.Find("btnSave", True).Single(), Button).PerformClick()
-                                                                              End Using
+                                                                              Dim f As Form = OtherVoucherWindowsTests.OpenFromGallery(main, "POS Invoice")
+                                                                              f.Controls.Find("txtInvoiceNo", True).Single().Text = "SN-POS"
+                                                                              OtherVoucherWindowsTests.Enter(f, "POSCash", 1, 3, "Camera SN")
+                                                                              Assert.True(OtherVoucherWindowsTests.Enter(f, "POSCash", 1, 4, "1"))
+                                                                              OtherVoucherWindowsTests.Enter(f, "POSCash", 1, 6, "500")
+                                                                              CType(Field(f, "ButtonTender"), Button).PerformClick()
+                                                                              CType(f.Controls.Find("btnSave", True).Single(), Button).PerformClick()
+                                                                              Assert.Equal(New String() {"C-1"}, Saved("v.VoucherNumber = 'SN-POS'"))
+                                                                              ReopenAndSave(main, "v.VoucherNumber = 'SN-POS'")
                                                                           End Sub)
                                   End Sub)
         Assert.Equal(New String() {"frmSerialNo"}, opened.ToArray())
-        Assert.Equal(New String() {"R-1", "R-2"}, db.Query("HomeCo", serials).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray())
+        Assert.Equal(New String() {"C-1"}, Saved("v.VoucherNumber = 'SN-POS'"))
     End Sub
 End Class
