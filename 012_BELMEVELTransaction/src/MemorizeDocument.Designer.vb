@@ -148,6 +148,8 @@ Partial Class MemorizeDocument
         'ButtonCancel
         '
         Me.ButtonCancel.Location = New System.Drawing.Point(548, 218)
+        Me.ButtonCancel.CausesValidation = False
+        Me.ButtonCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.ButtonCancel.Name = "ButtonCancel"
         Me.ButtonCancel.Size = New System.Drawing.Size(80, 19)
         Me.ButtonCancel.TabIndex = 0

@@ -240,6 +240,29 @@ Public Class VoucherJobsTests
     End Sub
 
     <Fact>
+    Public Sub TheMemorizeDialogClosesOnCancelWithItsNameLeftEmpty()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Cancel Rent')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Cancel Cash', 210)")
+        Dim cancelTookFocus As Boolean
+        WithMain(Sub(main)
+                     Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Payment")
+                     VoucherEntryTests.Enter(voucher, 1, 3, "Cancel Rent")
+                     VoucherEntryTests.Enter(voucher, 1, 8, "40")
+                     VoucherEntryTests.Enter(voucher, 2, 3, "Cancel Cash")
+                     VoucherEntryTests.Enter(voucher, 2, 9, "40")
+                     ' A click on Cancel first takes the focus from the (empty) name box, then clicks.
+                     Answering(Sub(f) f.BeginInvoke(New Action(Sub()
+                                                                   Dim cancel As Button = CType(Field(f, "ButtonCancel"), Button)
+                                                                   CType(Field(f, "txtDocumentName"), Control).Focus()
+                                                                   cancelTookFocus = cancel.Focus()
+                                                                   If Not cancelTookFocus Then CType(Field(f, "txtDocumentName"), Control).Text = "refused" ' else it stays open
+                                                                   cancel.PerformClick()
+                                                               End Sub)), Sub() Press(voucher, Keys.Control Or Keys.M))
+                 End Sub)
+        Assert.True(cancelTookFocus)
+        Assert.Equal(0, db.Query("HomeCo", "SELECT m.VoucherID FROM MemorizedDocuments m INNER JOIN LEDGER l ON l.Name = 'Cancel Rent' INNER JOIN AccountingAllocations a ON a.VouchersID = m.VoucherID AND a.LedgerID = l.ID").Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub AnAmountMovesWithItsLinesSideAndALineWithoutAmountIsRefusedWithItsMessage()
         db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Rent J')", "INSERT INTO LEDGER (Name) VALUES ('Owner J')")
         WithMain(Sub(main)
