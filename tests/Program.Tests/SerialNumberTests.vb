@@ -188,12 +188,14 @@ Public Class SerialNumberTests
         db.Execute("HomeCo", "INSERT INTO tblStockItem (Name, TrackSerialNumbers) VALUES ('Camera SN', 1)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('SN Counter', 230)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('SN Till', 210)", "INSERT INTO tblTender (Name, LedgerID) SELECT 'SN tender', ID FROM LEDGER WHERE Name = 'SN Till'")
         Dim opened As New List(Of String)
         Dim serials As Action(Of Form) = Typing(opened, {"C-1"})
+        ' The payment options list the tenders 1 to 3 only (SALESTYPE); the first of them with a ledger is paid with.
+        Dim tender As String = CStr(db.Query("HomeCo", "SELECT TOP 1 t.Name FROM tblTender t INNER JOIN LEDGER l ON l.ID = t.LedgerID WHERE t.ID IN (1, 2, 3) ORDER BY t.ID").Rows(0)(0))
         VoucherJobsTests.WithMain(Sub(main)
                                       main.Show()
                                       VoucherJobsTests.Answering(Sub(d)
                                                                      If d.GetType().Name = "frmSerialNo" Then serials(d) : Return
                                                                      Dim tenders As GridExtensions.DataEntryGrid = CType(Field(d, "grd"), GridExtensions.DataEntryGrid)
-                                                                     Type(tenders, Enumerable.Range(1, tenders.RowCount).Single(Function(r) tenders(r, 1).Text = "SN tender"), 3, "500")
+                                                                     Type(tenders, Enumerable.Range(1, tenders.RowCount).Single(Function(r) tenders(r, 1).Text = tender), 3, "500")
                                                                      CType(Field(d, "btnAccept"), Button).PerformClick()
                                                                  End Sub, Sub()
                                                                               Dim f As Form = OtherVoucherWindowsTests.OpenFromGallery(main, "POS Invoice")
