@@ -13,20 +13,13 @@ Public Class InventoryMastersTests
 
     ''' <summary>Opens the master of window ID sWID from the masters gallery's factory; modal messages it shows are closed and kept in shown.</summary>
     Private Shared Function Open(ByVal main As MDIMain, ByVal sWID As String, ByVal shown As List(Of String)) As Form
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
-                                   shown.Add(String.Join(" ", f.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
-                                   f.Close()
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            Call New BELMEVEL.Masters.MasterFactory().Show(sWID)
-            Application.DoEvents()
-        Finally
-            t.Stop()
-        End Try
+        Answering(Sub(f)
+                      shown.Add(String.Join(" ", f.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
+                      f.Close()
+                  End Sub, Sub()
+                               Call New BELMEVEL.Masters.MasterFactory().Show(sWID)
+                               Application.DoEvents()
+                           End Sub)
         Return main.ActiveMdiChild
     End Function
 

@@ -34,16 +34,10 @@ Public Class LedgerScreenTests
     ''' <summary>Runs act and returns the type names of the modal windows it opened (each closed), one per line.</summary>
     Private Shared Function ModalOpenedBy(ByVal act As Action) As String
         Dim seen As New List(Of String)
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               Dim box As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
-                               If box Is Nothing Then Return
-                               seen.Add(box.GetType().Name)
-                               box.Close()
-                           End Sub
-        t.Start()
-        act()
-        t.Dispose()
+        Answering(Sub(box)
+                      seen.Add(box.GetType().Name)
+                      box.Close()
+                  End Sub, act)
         Return String.Join(vbLf, seen)
     End Function
 

@@ -24,21 +24,6 @@ Public Class MasterRecordsMoreTests
         Application.DoEvents()
     End Sub
 
-    ''' <summary>Runs action, answering Yes to every question (or message) shown meanwhile.</summary>
-    Private Shared Sub WithYes(ByVal action As Action)
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               Dim q As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
-                               If q IsNot Nothing Then q.DialogResult = DialogResult.Yes
-                           End Sub
-        t.Start()
-        Try
-            action()
-        Finally
-            t.Dispose()
-        End Try
-    End Sub
-
     <Fact>
     Public Sub MRPListTasksAddAlterAndDeleteAnItemsMRP()
         db.Execute("HomeCo", "INSERT INTO tblStockItem (Name) VALUES ('MRP Soap')")
@@ -66,7 +51,7 @@ Public Class MasterRecordsMoreTests
                 Assert.Equal(120D, CDec(mrp()))
 
                 pick(list)
-                WithYes(Sub() ClickTask(list, "Delete"))
+                Answering(Sub(q) q.DialogResult = DialogResult.Yes, Sub() ClickTask(list, "Delete"))
                 Assert.Null(mrp())
             End Sub)
     End Sub
@@ -119,7 +104,7 @@ Public Class MasterRecordsMoreTests
                 Assert.Equal("Months", CStr(grd.GetCellText(row(), 6)))
 
                 grd.CurrentCell.MoveTo(row(), 6)
-                WithYes(Sub() Press(f, Keys.Alt Or Keys.D))
+                Answering(Sub(q) q.DialogResult = DialogResult.Yes, Sub() Press(f, Keys.Alt Or Keys.D))
                 Assert.Equal(0, level().Count)
             End Sub)
     End Sub

@@ -24,21 +24,6 @@ Public Class MasterRecordsTests
                  End Sub)
     End Sub
 
-    ''' <summary>Presses keys on f, answering Yes to every question (or message) it shows meanwhile.</summary>
-    Private Shared Sub PressYes(ByVal f As Form, ByVal keys As Keys)
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               Dim q As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
-                               If q IsNot Nothing Then q.DialogResult = DialogResult.Yes
-                           End Sub
-        t.Start()
-        Try
-            Press(f, keys)
-        Finally
-            t.Dispose()
-        End Try
-    End Sub
-
     ''' <summary>
     ''' On the master of sWID: Alt+C, name "X One" (X the screen's class) in the box nameBox, fill, Ctrl+A;
     ''' renamed "X One Mk2", Ctrl+A (the same row); Alt+C, "X Two", Ctrl+A; Alt+D (deleted); Alt+C, an

@@ -9,21 +9,6 @@ Public Class MastersAlterDeleteTests
         db = fixture
     End Sub
 
-    ''' <summary>Presses keys on f, answering Yes to the question it asks meanwhile.</summary>
-    Private Shared Sub PressYes(ByVal f As Form, ByVal keys As Keys)
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               Dim q As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
-                               If q IsNot Nothing Then q.DialogResult = DialogResult.Yes
-                           End Sub
-        t.Start()
-        Try
-            Press(f, keys)
-        Finally
-            t.Dispose()
-        End Try
-    End Sub
-
     <Fact>
     Public Sub LedgerPickedRenamedTwiceThenDeleted()
         db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Rao Brothers')")

@@ -28,20 +28,14 @@ Public Class PayrollGalleryTests
     ''' <summary>Runs action in the main window, closing (and noting the captions of) the messages it shows.</summary>
     Friend Shared Function InMain(ByVal action As Action(Of MDIMain)) As List(Of String)
         Dim shown As New List(Of String)
-        Dim closer As New Timer With {.Interval = 200}
-        AddHandler closer.Tick, Sub()
-                                    For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
-                                        shown.Add(f.Text)
-                                        f.Close()
-                                    Next
-                                End Sub
         Dim main As MDIMain = MDIMain.DefInstance
         Try
             main.Show()
-            closer.Start()
-            action(main)
+            Answering(Sub(f)
+                          shown.Add(f.Text)
+                          f.Close()
+                      End Sub, Sub() action(main))
         Finally
-            closer.Stop()
             main.Hide()
             main.Dispose()
         End Try

@@ -66,6 +66,11 @@ Public Module ScreenDriving
         End Try
     End Sub
 
+    ''' <summary>Presses keys on f, answering Yes to every question (or message) it shows meanwhile.</summary>
+    Public Sub PressYes(ByVal f As Form, ByVal keys As Keys)
+        Answering(Sub(q) q.DialogResult = DialogResult.Yes, Sub() Press(f, keys))
+    End Sub
+
     ''' <summary>Runs action, typing each of answers into the input boxes it opens (OK) and closing the message boxes.</summary>
     Public Sub Answering(ByVal answers As Queue(Of String), ByVal action As Action)
         Answering(Sub(box)
