@@ -68,26 +68,12 @@ Public Class ReportsR1Tests
 
     ''' <summary>Presses F12 on the main window and answers the options dialog that opens with answer.</summary>
     Private Shared Sub Customize(ByVal main As Form, ByVal answer As Action(Of BaseDlgReportCustomize))
-        Dim seen As Boolean
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               Dim dlg As BaseDlgReportCustomize = Application.OpenForms.OfType(Of BaseDlgReportCustomize)().FirstOrDefault(Function(x) x.Modal)
-                               If dlg Is Nothing Then Return
-                               t.Stop()
-                               seen = True
-                               answer(dlg)
-                               CType(Field(dlg, "btnOK"), Button).PerformClick()
-                           End Sub
-        t.Start()
-        Press(main, Keys.F12)
-        t.Dispose()
-        Assert.True(seen, "no options dialog")
+        ReportsR24Tests.Customize(main, Sub(dlg) answer(CType(dlg, BaseDlgReportCustomize)))
     End Sub
 
     ''' <summary>Sets the options dialog's period (its date tab).</summary>
     Private Shared Sub Period(ByVal dlg As BaseDlgReportCustomize, ByVal from As Date, ByVal upTo As Date)
-        CType(Field(dlg, "dtpFrom"), DateTimePicker).Value = from
-        CType(Field(dlg, "dtpTo"), DateTimePicker).Value = upTo
+        ReportsR24Tests.Period(dlg, from, upTo)
     End Sub
 
     ''' <summary>The report's grid of that name.</summary>
