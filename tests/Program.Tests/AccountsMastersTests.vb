@@ -16,18 +16,9 @@ Public Class AccountsMastersTests
 
 
 
-    ''' <summary>Opens the master of the window ID in the main window and hands its screen to use.</summary>
-    Private Shared Sub WithMaster(ByVal sWID As String, ByVal use As Action(Of Form))
-        WithMain(Sub(main)
-                     Call New BELMEVEL.Masters.MasterFactory().Show(sWID)
-                     Dim t As Type = BELMEVEL.Masters.MasterFactory.GetFormType(sWID)
-                     use(main.MdiChildren.Single(Function(f) f.GetType() Is t))
-                 End Sub)
-    End Sub
-
     <Fact>
     Public Sub VoucherTypeScreenSavesANewVoucherType()
-        WithMaster(WID.Masters.Accounts.VoucherTypes,
+        OnMaster(WID.Masters.Accounts.VoucherTypes,
             Sub(f)
                 Press(f, Keys.Alt Or Keys.C)
                 Field(f, "txtName").Text = "Cash Sale"
@@ -38,7 +29,7 @@ Public Class AccountsMastersTests
 
     <Fact>
     Public Sub VoucherTypeScreenSavesItsPrefix()
-        WithMaster(WID.Masters.Accounts.VoucherTypes,
+        OnMaster(WID.Masters.Accounts.VoucherTypes,
             Sub(f)
                 Press(f, Keys.Alt Or Keys.C)
                 Field(f, "txtName").Text = "Counter Sale"
@@ -61,7 +52,7 @@ Public Class AccountsMastersTests
                                    m.Close()
                                Next
                            End Sub
-        WithMaster(WID.Masters.Accounts.VoucherTypes,
+        OnMaster(WID.Masters.Accounts.VoucherTypes,
             Sub(f)
                 t.Start()
                 Dim pos As CheckBox = CType(Field(f, "chkUseForPOS"), CheckBox)
@@ -74,7 +65,7 @@ Public Class AccountsMastersTests
     <Fact>
     Public Sub CurrencyScreenSavesACurrency()
         Dim id As Integer
-        WithMaster(WID.Masters.Accounts.Currencies,
+        OnMaster(WID.Masters.Accounts.Currencies,
             Sub(f)
                 Press(f, Keys.Alt Or Keys.C)
                 Field(f, "txtCurrencySymbol").Text = "EUR"
@@ -89,7 +80,7 @@ Public Class AccountsMastersTests
 
     <Fact>
     Public Sub CurrencyScreenSavesItsStandardExchangeRate()
-        WithMaster(WID.Masters.Accounts.Currencies,
+        OnMaster(WID.Masters.Accounts.Currencies,
             Sub(f)
                 Press(f, Keys.Alt Or Keys.C)
                 Field(f, "txtCurrencySymbol").Text = "GBP"
@@ -103,7 +94,7 @@ Public Class AccountsMastersTests
 
     <Fact>
     Public Sub CostCentreClassScreenSavesAClass()
-        WithMaster(WID.Masters.Accounts.CostCentreClass,
+        OnMaster(WID.Masters.Accounts.CostCentreClass,
             Sub(f)
                 Assert.Equal("Class Name", Field(f, "lblCCClassName").Text)
                 Press(f, Keys.Control Or Keys.A)
@@ -113,7 +104,7 @@ Public Class AccountsMastersTests
 
     <Fact>
     Public Sub PriceLevelsDialogAddsAPriceLevel()
-        WithMaster(WID.Masters.Inventory.PriceLevel,
+        OnMaster(WID.Masters.Inventory.PriceLevel,
             Sub(f)
                 Dim grd As GridExtensions.DataEntryGrid = CType(Field(f, "grd"), GridExtensions.DataEntryGrid)
                 Dim free As Integer = Enumerable.Range(1, grd.RowCount).First(Function(r) grd(r, 1).Text = "")
@@ -126,7 +117,7 @@ Public Class AccountsMastersTests
     <Fact>
     Public Sub PriceListScreenSavesAnItemsRateForAPriceLevel()
         db.Execute("HomeCo", "INSERT INTO PriceList (Name) VALUES ('Retail')", "INSERT INTO tblStockItem (Name) VALUES ('Copper Wire')")
-        WithMaster(WID.Masters.Inventory.PriceList,
+        OnMaster(WID.Masters.Inventory.PriceList,
             Sub(f)
                 Field(f, "cmbPriceLevel").Text = "Retail"
                 Field(f, "DTP_ApplFrom").Text = "01/12/2026"
@@ -141,7 +132,7 @@ Public Class AccountsMastersTests
     <Fact>
     Public Sub DiscountSchemeScreenSavesASchemeRow()
         db.Execute("HomeCo", "INSERT INTO tblStockItem (Name) VALUES ('Tea Pack')")
-        WithMaster(WID.Masters.Inventory.DiscountScheme,
+        OnMaster(WID.Masters.Inventory.DiscountScheme,
             Sub(f)
                 Assert.Equal("Name", Field(f, "lblName").Text)
                 Press(f, Keys.Alt Or Keys.C)
@@ -159,6 +150,6 @@ Public Class AccountsMastersTests
 
     <Fact>
     Public Sub BudgetDetailsShowTheirPeriodGrid()
-        WithMaster(WID.Masters.Accounts.Budgets, Sub(f) Assert.Equal("Total", CType(Field(f, "grdBPD"), GridExtensions.DataEntryGrid)(1, 4).Text))
+        OnMaster(WID.Masters.Accounts.Budgets, Sub(f) Assert.Equal("Total", CType(Field(f, "grdBPD"), GridExtensions.DataEntryGrid)(1, 4).Text))
     End Sub
 End Class

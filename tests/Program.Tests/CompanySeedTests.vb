@@ -15,11 +15,7 @@ Public Class CompanySeedTests
 
     ''' <summary>Opens the new company SeedCo, then the master of the window ID and hands its screen to use.</summary>
     Private Shared Sub OnNewCompanysMaster(ByVal sWID As String, ByVal use As Action(Of Form))
-        WithMain(Sub(main)
-                     Call New BELMEVEL.Masters.MasterFactory().Show(sWID)
-                     Dim t As Type = BELMEVEL.Masters.MasterFactory.GetFormType(sWID)
-                     use(main.MdiChildren.Single(Function(f) f.GetType() Is t))
-                 End Sub, "SeedCo")
+        OnMaster(sWID, use, "SeedCo")
     End Sub
 
     <Fact>

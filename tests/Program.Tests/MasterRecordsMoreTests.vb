@@ -35,7 +35,7 @@ Public Class MasterRecordsMoreTests
                                           Dim grd As DataGridView = CType(Field(list, "grd"), DataGridView)
                                           grd.CurrentCell = grd.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("ItemName").Value) = "MRP Soap").Cells("ItemName")
                                       End Sub
-        MasterRecordsTests.OnMaster(WID.Masters.Inventory.MRPList,
+        OnMaster(WID.Masters.Inventory.MRPList,
             Sub(list)
                 ClickTask(list, "New")
                 CType(Field(entry(), "cmbItem"), ComboBox).SelectedValue = item
@@ -65,7 +65,7 @@ Public Class MasterRecordsMoreTests
         Dim pcs As Integer = idOf("SELECT iUnitOfMeasureID FROM tblUnitOfMeasurements WHERE sSymbol = 'Pcs'")
         Dim hardware As Integer = idOf("SELECT ID FROM tblStockCategory WHERE Name = 'Hardware'")
         Dim lists As String() = {"cmbUnits", "cmbAltUnit", "cmbUnder", "cmbCategory"}
-        MasterRecordsTests.OnMaster(WID.Masters.Inventory.StockItems,
+        OnMaster(WID.Masters.Inventory.StockItems,
             Sub(f)
                 Dim list As Func(Of String, ComboBox) = Function(n) CType(Field(f, n), ComboBox)
                 Press(f, Keys.Alt Or Keys.C)
@@ -93,7 +93,7 @@ Public Class MasterRecordsMoreTests
         db.Execute("HomeCo", "INSERT INTO tblStockItem (Name) VALUES ('Reorder Nut')", "INSERT INTO Priority_Type (Priority) VALUES ('Urgent')")
         Dim item As Integer = CInt(db.Query("HomeCo", "SELECT ID FROM tblStockItem WHERE Name = 'Reorder Nut'").Rows(0)(0))
         Dim level As Func(Of DataRowCollection) = Function() db.Query("HomeCo", "SELECT p.Per_PeriodName, t.Priority FROM tblReorderLevel r LEFT JOIN [Period] p ON p.Per_PeriodID = r.Per_PeriodID LEFT JOIN Priority_Type t ON t.RangeID = r.Per_PriorityId WHERE r.ItemID = " & item).Rows
-        MasterRecordsTests.OnMaster(WID.Masters.Inventory.ReorderLevels,
+        OnMaster(WID.Masters.Inventory.ReorderLevels,
             Sub(f)
                 Dim grd As Object = Field(f, "grd")
                 Dim row As Func(Of Integer) = Function() Enumerable.Range(1, CInt(grd.RowCount)).Single(Function(r) CStr(grd.GetCellText(r, 3)) = "Reorder Nut")
@@ -111,7 +111,7 @@ Public Class MasterRecordsMoreTests
 
     <Fact>
     Public Sub ScenarioListsThePrimaryVoucherTypesAndKeepsThoseChecked()
-        MasterRecordsTests.OnMaster(WID.Masters.Accounts.Scenarios,
+        OnMaster(WID.Masters.Accounts.Scenarios,
             Sub(f)
                 Dim include As CheckedListBox = CType(Field(f, "lst_Include"), CheckedListBox)
                 Dim exclude As CheckedListBox = CType(Field(f, "lst_Exclude"), CheckedListBox)

@@ -13,17 +13,6 @@ Public Class MasterRecordsTests
         db = fixture
     End Sub
 
-    ''' <summary>Opens the master of window sWID in the main window and hands its screen to use.</summary>
-    Friend Shared Sub OnMaster(ByVal sWID As String, ByVal use As Action(Of Form))
-        WithMain(Sub(main)
-                     Call New BELMEVEL.Masters.MasterFactory().Show(sWID)
-                     Dim t As Type = BELMEVEL.Masters.MasterFactory.GetFormType(sWID)
-                     Dim f As Form = main.MdiChildren.Single(Function(x) x.GetType() Is t)
-                     Application.DoEvents()
-                     use(f)
-                 End Sub)
-    End Sub
-
     ''' <summary>
     ''' On the master of sWID: Alt+C, name "X One" (X the screen's class) in the box nameBox, fill, Ctrl+A;
     ''' renamed "X One Mk2", Ctrl+A (the same row); Alt+C, "X Two", Ctrl+A; Alt+D (deleted); Alt+C, an

@@ -13,7 +13,7 @@ Public Class MastersAlterDeleteTests
     Public Sub LedgerPickedRenamedTwiceThenDeleted()
         db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Rao Brothers')")
         Dim id As Integer = CInt(db.Query("HomeCo", "SELECT ID FROM LEDGER WHERE Name = 'Rao Brothers'").Rows(0)(0))
-        MasterRecordsTests.OnMaster(WID.Masters.Accounts.Ledger,
+        OnMaster(WID.Masters.Accounts.Ledger,
             Sub(f)
                 CType(f.Controls.Find("cmbUnderView", True).First(), ComboBox).SelectedValue = id
                 Dim name As Control = f.Controls.Find("txtName", True).First(Function(c) c.Visible)
@@ -33,7 +33,7 @@ Public Class MastersAlterDeleteTests
     ''' </summary>
     Private Sub SaveAlterTwiceDelete(ByVal sWID As String, ByVal nameBox As String, ByVal table As String, ByVal key As String, Optional ByVal nameColumn As String = "Name", Optional ByVal fill As Action(Of Form) = Nothing)
         Dim named As Func(Of String, DataRowCollection) = Function(n) db.Query("HomeCo", "SELECT " & nameColumn & " FROM " & table & " WHERE " & nameColumn & " LIKE '" & n & "%'").Rows
-        MasterRecordsTests.OnMaster(sWID,
+        OnMaster(sWID,
             Sub(f)
                 Dim x As String = f.GetType().Name
                 Dim name As Control = CType(Field(f, nameBox), Control)
@@ -96,7 +96,7 @@ Public Class MastersAlterDeleteTests
         Dim a As Integer = idOf("SELECT ID FROM Project WHERE Name = 'Site A'")
         Dim b As Integer = idOf("SELECT ID FROM Project WHERE Name = 'Site B'")
         Dim running As Integer = idOf("SELECT ID FROM ProjectStatus WHERE Status = 'Running'")
-        MasterRecordsTests.OnMaster(WID.Masters.Accounts.Project,
+        OnMaster(WID.Masters.Accounts.Project,
             Sub(f)
                 CType(Field(f, "cmbUnderView"), ComboBox).SelectedValue = b
                 Dim name As Control = CType(Field(f, "txtName"), Control)
@@ -113,7 +113,7 @@ Public Class MastersAlterDeleteTests
     <Fact>
     Public Sub CurrencySavedTwiceKeepsItsRateOnceAndTheNextStartsWithNone()
         Dim rateCount As Func(Of String, Integer) = Function(symbol) db.Query("HomeCo", "SELECT r.MultiplyRate FROM StandardExchangeRate r, tblCurrency c WHERE r.CurrencyID = c.Currency_ID AND c.Currency_Name = '" & symbol & "'").Rows.Count
-        MasterRecordsTests.OnMaster(WID.Masters.Accounts.Currencies,
+        OnMaster(WID.Masters.Accounts.Currencies,
             Sub(f)
                 Dim symbol As Control = CType(Field(f, "txtCurrencySymbol"), Control)
                 symbol.Text = "CHF"

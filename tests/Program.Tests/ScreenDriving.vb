@@ -51,6 +51,17 @@ Public Module ScreenDriving
                     End Sub, company)
     End Sub
 
+    ''' <summary>Opens the master of window ID sWID in the main window of company, as the masters gallery does, and hands its screen to use.</summary>
+    Public Sub OnMaster(ByVal sWID As String, ByVal use As Action(Of Form), Optional ByVal company As String = "HomeCo")
+        WithMain(Sub(main)
+                     Call New BELMEVEL.Masters.MasterFactory().Show(sWID)
+                     Dim t As Type = BELMEVEL.Masters.MasterFactory.GetFormType(sWID)
+                     Dim f As Form = main.MdiChildren.Single(Function(x) x.GetType() Is t)
+                     Application.DoEvents()
+                     use(f)
+                 End Sub, company)
+    End Sub
+
     ''' <summary>Runs action while a timer hands each modal window that opens meanwhile to answer (again on each tick while it stays open).</summary>
     Public Sub Answering(ByVal answer As Action(Of Form), ByVal action As Action)
         Dim t As New Timer With {.Interval = 200}
