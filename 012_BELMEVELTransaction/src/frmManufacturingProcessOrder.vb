@@ -193,6 +193,10 @@ Partial Public Class frmManufacturingProcessOrder
 
             .txtBatchName.Text = ""
             .txtExpiryDays.Text = ""
+            .txtOrderNumber.Text = ""
+            .cboStockItemName.SelectedIndex = -1
+            .txtItemDescription.Text = ""
+            .cboRoutingName.SelectedIndex = -1
         End With
         emptyMemorize()
     End Sub
@@ -311,6 +315,7 @@ Partial Public Class frmManufacturingProcessOrder
         MfgOrder.VoucherType = Me.mVoucherTypeId
         MfgOrder.OrderReferenceValue = txt_ReferenceNo.Text
         MfgOrder.ReferenceNo = txtVoucherNo.Text
+        MfgOrder.OrderNumber = txtOrderNumber.Text
         MfgOrder.BatchName = txtBatchName.Text
         MfgOrder.OrderVouchersDate = DTP_VoucherDate.Value
 
@@ -413,6 +418,7 @@ Partial Public Class frmManufacturingProcessOrder
 
 
     Protected Overrides Sub LoadVoucher(ByVal iVouchersID As Integer)
+        MyBase.LoadVoucher(iVouchersID)
         With Me
             If iVouchersID > 0 Then 'Display the information.
                 .mVoucherId = iVouchersID
@@ -466,7 +472,10 @@ Partial Public Class frmManufacturingProcessOrder
                 Me.txtExpiryDays.Text = tmpVoucher.ExpiryDays
 
                 Me.checkAddButton()
+            Else
+                .EmptyFill()
             End If
+            GetMfgOrderObject()
             Me.UpdateVoucherCurrentAction()
 
 
@@ -533,7 +542,7 @@ Partial Public Class frmManufacturingProcessOrder
 
             .MyBase_Validating(False, New MasterSaveEventArgs)
 
-            If .mVoucherId < 0 Or (hasDataManupulated = True) Then
+            If .mVoucherId < 0 Or .IsInEditMode Or (hasDataManupulated = True) Then
 
                 If Not MfgOrder Is Nothing Then
                     Dim err As MasterSaveEventArgs = MfgOrder.ValidateAllObject
@@ -548,6 +557,7 @@ Partial Public Class frmManufacturingProcessOrder
                 dt.Rows.Add(dt.NewRow())
 
                 MyBase.SaveMasterTime = False
+                MyBase.StartDateTime = Me.mVoucher.VouchersDate
                 MyBase.SaveMaster("MONumber", dt)
 
                 MfgOrder.VoucherType = Me.mVoucherTypeId

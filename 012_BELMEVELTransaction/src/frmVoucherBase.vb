@@ -349,14 +349,16 @@ Public Class frmVoucherBase
 
     ''' <summary>
     ''' Writes the voucher's master row (type, date, the number in numberColumn of the row the
-    ''' screen filled, when it has one) and reports the save (OnMasterSave) with the new id.
+    ''' screen filled, when it has one; a saved voucher's row takes the date and number) and reports the save (OnMasterSave) with its id.
     ''' </summary>
     Protected Sub SaveMaster(ByVal numberColumn As String, ByVal dt As DataTable)
         Dim number As String = Nothing
         If dt IsNot Nothing AndAlso dt.Rows.Count > 0 AndAlso dt.Columns.Contains(numberColumn) Then number = CStr(dt.Rows(0)(numberColumn) & "")
         BeginTrans()
         Try
-            If Not InsertVoucherMaster(VoucherTypeID, StartDateTime, 0, , number) Then
+            If VouchersID > 0 Then
+                ExecuteScalarInTrans("UPDATE Vouchers SET VoucherDate = @p0, VoucherNumber = @p1 WHERE VouchersID = @p2", StartDateTime, number, VouchersID)
+            ElseIf Not InsertVoucherMaster(VoucherTypeID, StartDateTime, 0, , number) Then
                 RollbackTrans()
                 Exit Sub
             End If

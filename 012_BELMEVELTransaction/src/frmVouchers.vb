@@ -11,10 +11,11 @@ Public Class frmVouchers
 
     ''' <summary>
     ''' The screen a voucher of the row is entered in, by its kind (EntityType): POS bills, stock,
-    ''' physical stock and manufacturing journals open in their own windows, the others here.
+    ''' physical stock and manufacturing journals open in their own windows, as do excise payments (by their type), the others here.
     ''' </summary>
     Public Shared Function ForRow(ByVal dr As DataRow) As Form
         Dim id As Integer = CInt(dr("VouchersID"))
+        If Convert.ToString(dr("VoucherTypesID")) = CStr(VoucherTypes.ExciseReceipts) Then Return New frmExcisePymtRcptNew(id, False)
         Select Case If(dr.Table.Columns.Contains("EntityType"), Convert.ToString(dr("EntityType")), String.Empty)
             Case GetType(DRADEREL.POSInvoice).Name : Return New frmPOS(String.Empty, CInt(dr("VoucherTypesID"))) With {.VouchersID = id}
             Case GetType(DRADEREL.StockJournal).Name : Return New frmStockJournal(id)

@@ -34,6 +34,11 @@ Public Class ExcisePaymentWindowTests
                                       CType(f.Controls.Find("btnPrev", True).Single(), Button).PerformClick()
                                       Assert.Equal("PLA Bank", f.Controls.Find("Cbo_PartyLedgerList", True).Single().Text)
                                       Assert.Equal(New String() {"Basic Excise Duty|1000.00", "Education Cess|20.00", "|0.00"}, OtherVoucherWindowsTests.Rows(f, "grd", 1, 1, 3))
+                                      ' Drilled down from the voucher list, it opens in this window on itself.
+                                      OtherVoucherWindowsTests.DrillDown(main, CInt(db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Narration = 'Duty for June'").Rows(0)(0)))
+                                      Dim drilled As Form = main.MdiChildren.Last(Function(w) TypeOf w Is BELMEVEL.Transaction.frmExcisePymtRcptNew AndAlso w IsNot f)
+                                      Assert.Equal("PLA Bank", drilled.Controls.Find("Cbo_PartyLedgerList", True).Single().Text)
+                                      Assert.Equal(New String() {"Basic Excise Duty|1000.00", "Education Cess|20.00", "|0.00"}, OtherVoucherWindowsTests.Rows(drilled, "grd", 1, 1, 3))
                                   End Sub)
     End Sub
 End Class

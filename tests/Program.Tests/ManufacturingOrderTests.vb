@@ -56,6 +56,22 @@ Public Class ManufacturingOrderTests
                                           Assert.Equal({"7", "MO-7", "Oak Chair", "25.0000", "Work In Progress", "B-7", "30"}, values(reopened))
                                           Assert.Equal("Manufacturing Order (Alteration)", reopened.Text)
                                       End Using
+                                      ' Brought back by Prev, moved on to Completed in batch B-8 and saved: its own voucher and order rows change.
+                                      Dim vouchers As Object = db.Query("HomeCo", "SELECT COUNT(*) FROM Vouchers").Rows(0)(0)
+                                      Using f As Form = OtherVoucherWindowsTests.OpenFromGallery(main, "Manufacturing Order")
+                                          Dim blank As String() = values(f)
+                                          CType(f.Controls.Find("btnPrev", True).Single(), Button).PerformClick()
+                                          CType(f.Controls.Find("cboMOStatus", True).Single(), ComboBox).SelectedIndex = 2
+                                          f.Controls.Find("txtBatchName", True).Single().Text = "B-8"
+                                          CType(f, ContainerControl).ValidateChildren()
+                                          CType(f.Controls.Find("btnSave", True).Single(), Button).PerformClick()
+                                          Assert.Equal(vouchers, db.Query("HomeCo", "SELECT COUNT(*) FROM Vouchers").Rows(0)(0))
+                                          Assert.Equal({"7", "MO-7", "B-8", "3"}, db.Query("HomeCo", "SELECT v.VoucherNumber, o.OrderNumber, o.BatchName, o.Status FROM NEWSTOCKITEMORDER o INNER JOIN Vouchers v ON v.VouchersID = o.VoucherID WHERE o.VoucherID = " & id).Rows(0).ItemArray.Select(Function(v) CStr(v)).ToArray())
+                                          ' New shows a blank order with the next number, as the window first opened.
+                                          CType(f.Controls.Find("btnNew", True).Single(), Button).PerformClick()
+                                          Assert.Equal(blank, values(f))
+                                          Assert.Equal("Manufacturing Order (Creation)", f.Text)
+                                      End Using
                                   End Sub)
     End Sub
 End Class

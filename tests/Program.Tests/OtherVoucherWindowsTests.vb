@@ -34,6 +34,14 @@ Public Class OtherVoucherWindowsTests
         Return main.MdiChildren.Except(before).Single(Function(f) TypeOf f IsNot TransactionForm)
     End Function
 
+    ''' <summary>Opens the voucher list from the gallery and drills down (double-click) into the voucher with this id.</summary>
+    Friend Shared Sub DrillDown(ByVal main As MDIMain, ByVal id As Integer)
+        Dim vouchers As Form = OpenFromGallery(main, "frmEditVouchers")
+        Dim rows As DataTable = CType(CType(vouchers.Controls.Find("grd", True).Single(), DataGridView).DataSource, DataTable)
+        CType(Field(vouchers, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView).FocusedRowHandle = rows.Rows.IndexOf(rows.Select("VouchersID = " & id).Single())
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(vouchers.Controls.Find("grd", True).Single(), New Object() {EventArgs.Empty})
+    End Sub
+
     ''' <summary>Types text into the grid's cell as a user does (edit, type, Enter); False when the grid refused it.</summary>
     Friend Shared Function Enter(ByVal f As Form, ByVal grid As String, ByVal row As Integer, ByVal col As Integer, ByVal text As String) As Boolean
         Dim grd As GridExtensions.DataEntryGrid = CType(f.Controls.Find(grid, True).Single(), GridExtensions.DataEntryGrid)
@@ -226,10 +234,7 @@ Public Class OtherVoucherWindowsTests
         db.Execute("HomeCo", "INSERT INTO Vouchers (VoucherTypesID, VoucherDate, EntityType, VoucherNumber, Reference) VALUES (23, '2027-06-11', 'StockJournal', 'SJ-D1', 'DRILL-SJ')")
         Dim id As Integer = CInt(db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Reference = 'DRILL-SJ'").Rows(0)(0))
         WithMain(Sub(main)
-                     Dim vouchers As Form = OpenFromGallery(main, "frmEditVouchers")
-                     Dim rows As DataTable = CType(CType(vouchers.Controls.Find("grd", True).Single(), DataGridView).DataSource, DataTable)
-                     CType(Field(vouchers, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView).FocusedRowHandle = rows.Rows.IndexOf(rows.Select("VouchersID = " & id).Single())
-                     GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(vouchers.Controls.Find("grd", True).Single(), New Object() {EventArgs.Empty})
+                     DrillDown(main, id)
                      Dim opened As Form = main.MdiChildren.Last(Function(f) f.GetType().Name = "frmStockJournal")
                      Assert.Equal("DRILL-SJ", opened.Controls.Find("txt_ReferenceNo", True).Single().Text)
                  End Sub)
