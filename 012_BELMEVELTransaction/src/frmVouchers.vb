@@ -16,6 +16,7 @@ Public Class frmVouchers
     Public Shared Function ForRow(ByVal dr As DataRow) As Form
         Dim id As Integer = CInt(dr("VouchersID"))
         If Convert.ToString(dr("VoucherTypesID")) = CStr(VoucherTypes.ExciseReceipts) Then Return New frmExcisePymtRcptNew(id, False)
+        If New BELMEVEL.DBMisc().ExecuteQueryReturnField("SELECT VoucherID FROM NEWSTOCKITEMORDER WHERE VoucherID = @p0", id) IsNot Nothing Then Return New frmManufacturingProcessOrder(BELMEVEL.VoucherType.Abbr.Manufacturing_Journal, CInt(dr("VoucherTypesID"))) With {.VouchersID = id}
         Select Case If(dr.Table.Columns.Contains("EntityType"), Convert.ToString(dr("EntityType")), String.Empty)
             Case GetType(DRADEREL.POSInvoice).Name : Return New frmPOS(String.Empty, CInt(dr("VoucherTypesID"))) With {.VouchersID = id}
             Case GetType(DRADEREL.StockJournal).Name : Return New frmStockJournal(id)

@@ -72,6 +72,11 @@ Public Class ManufacturingOrderTests
                                           Assert.Equal(blank, values(f))
                                           Assert.Equal("Manufacturing Order (Creation)", f.Text)
                                       End Using
+                                      ' Drilled down from the voucher list, it opens in the order window on itself.
+                                      OtherVoucherWindowsTests.DrillDown(main, id)
+                                      Using drilled As Form = main.MdiChildren.Last(Function(w) TypeOf w Is BELMEVEL.Transaction.frmManufacturingProcessOrder)
+                                          Assert.Equal({"7", "MO-7", "Oak Chair", "25.0000", "Completed", "B-8", "30"}, values(drilled))
+                                      End Using
                                   End Sub)
     End Sub
 End Class
