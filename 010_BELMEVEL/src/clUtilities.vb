@@ -671,6 +671,7 @@ Module modEventHandlers
                 End Using
             Case "detach"
                 Dim name As String = CompanyDatabaseName(DefaultMDBPath)
+                If name = "" Then MessageBox.Show("There is no company to detach.", CCaptionTPlusPlus, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 If name = "" OrElse MessageBox.Show("Detach the company database " & name & " from the server?", CCaptionTPlusPlus, MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then Return Nothing
                 Dim folder As String
                 Using helper As New SQLExpressHelper

@@ -100,6 +100,27 @@ Public Class ShellTests
     End Sub
 
     <Fact>
+    Public Sub WithNoCompanyYetBackupAndDetachOnTheStartScreenSaySoAndOpenNothing()
+        ' A first start: Open Company's setting as shipped, no company open.
+        Dim settings As Configuration.ApplicationSettingsBase = CType(GetType(CompanyAccount).Assembly.GetType("BELMEVEL.My.MySettings").GetProperty("Default").GetValue(Nothing), Configuration.ApplicationSettingsBase)
+        settings("DefaultMDBPath") = settings.Properties("DefaultMDBPath").DefaultValue
+        gCompany.Database = ""
+        Try
+            Dim shown As New List(Of String)
+            For Each link As String In {"lnkBackup", "lnkDetachDatabase"}
+                Answering(Sub(f)
+                              shown.Add(f.GetType().Name & ": " & CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(f)))
+                              f.Close()
+                          End Sub, Sub() ClickLink(link))
+            Next
+            Assert.Equal({"MessageBoxForm: There is no company to back up.", "MessageBoxForm: There is no company to detach."}, shown.ToArray())
+            Assert.Null(StartUpWizard.NextScreen)
+        Finally
+            gCompany.Database = "HomeCo"
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DetachOnTheStartScreenLeavesTheDatabaseFileForAttach()
         db.CreateCompanyDatabase("DetachCo")
         DefaultMDBPath = "DetachCo"

@@ -37,7 +37,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
-         Global.System.Configuration.DefaultSettingValueAttribute("BELMEVEL")> _
+         Global.System.Configuration.DefaultSettingValueAttribute("")> _
         Public Property DefaultMDBPath() As String
             Get
                 Return CType(Me("DefaultMDBPath"), String)

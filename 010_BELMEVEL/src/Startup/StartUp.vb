@@ -41,7 +41,9 @@ Friend Module StartUp
                 End Using
             End If
 
-            If companies.OpenCompany() <> eOpenCompanyResult.eOCR_OPENED Then Continue Do
+            Dim opened As eOpenCompanyResult = companies.OpenCompany()
+            If opened = eOpenCompanyResult.eOCR_MISSING_PATH Then MessageBox.Show("There is no company to open.", CCaptionTPlusPlus, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            If opened <> eOpenCompanyResult.eOCR_OPENED Then Continue Do
             Using login As New UI.DlgLogin
                 If login.ShowDialog() <> DialogResult.OK Then
                     companies.ShutDown(companies.ActiveCompany, True)
