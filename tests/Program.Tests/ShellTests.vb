@@ -156,9 +156,12 @@ Public Class ShellTests
             MenuEntry(main, "&Tools", "S&ecurity").PerformClick()
             Dim profiles As Form = main.MdiChildren.Single(Function(f) f.GetType().Name = "frmSecurityProfiles")
             Dim grd As DataGridView = profiles.Controls.OfType(Of DataGridView)().Single()
-            Dim features As DataRowView = grd.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CType(r.DataBoundItem, DataRowView)).Single(Function(v) CStr(v("WindowText")) = "Others: Features")
-            features("SecurityLevel") = 0
-            features.EndEdit()
+            ' The level is chosen in the row's combo, as a user picks it.
+            grd.CurrentCell = grd.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(CType(r.DataBoundItem, DataRowView)("WindowText")) = "Others: Features").Cells(1)
+            grd.BeginEdit(True)
+            Dim combo As ComboBox = CType(grd.EditingControl, ComboBox)
+            Assert.Equal("3 Also delete", combo.Text)
+            combo.SelectedIndex = 0
             Click(ScreenDriving.Field(profiles, "btnSave"))
             Assert.Equal(0, CInt(db.Query("HomeCo", "SELECT SecurityLevel FROM gemSecurity WHERE WindowID = '" & WID.Others.Features & "'").Rows(0)(0)))
 

@@ -26,7 +26,7 @@ Namespace UI
             Next
             table.DefaultView.Sort = "WindowText"
             grd.Columns.Add(New DataGridViewTextBoxColumn With {.DataPropertyName = "WindowText", .HeaderText = "Window", .ReadOnly = True, .AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill})
-            Dim level As New DataGridViewComboBoxColumn With {.DataPropertyName = "SecurityLevel", .HeaderText = "Security level", .Width = 200, .ValueMember = "Key", .DisplayMember = "Value"}
+            Dim level As New DataGridViewComboBoxColumn With {.CellTemplate = New LevelCell, .DataPropertyName = "SecurityLevel", .HeaderText = "Security level", .Width = 200, .ValueMember = "Key", .DisplayMember = "Value"}
             level.DataSource = New List(Of KeyValuePair(Of Integer, String)) From {
                 New KeyValuePair(Of Integer, String)(0, "0 No access"), New KeyValuePair(Of Integer, String)(1, "1 Display and print"),
                 New KeyValuePair(Of Integer, String)(2, "2 Also create and alter"), New KeyValuePair(Of Integer, String)(3, "3 Also delete")}
@@ -38,9 +38,29 @@ Namespace UI
             Controls.Add(buttons)
         End Sub
 
+        ''' <summary>
+        ''' A level cell that starts its combo at the row's level and gives back the level chosen
+        ''' (Mono's combo cell does neither: it starts at the first item and gives back the text).
+        ''' </summary>
+        Private Class LevelCell
+            Inherits DataGridViewComboBoxCell
+
+            Public Overrides Sub InitializeEditingControl(ByVal rowIndex As Integer, ByVal initialFormattedValue As Object, ByVal dataGridViewCellStyle As DataGridViewCellStyle)
+                MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
+                CType(DataGridView.EditingControl, ComboBox).SelectedValue = GetValue(rowIndex)
+            End Sub
+
+            ''' <summary>The level is the number the chosen text ("0 No access" ...) begins with.</summary>
+            Public Overrides Function ParseFormattedValue(ByVal formattedValue As Object, ByVal cellStyle As DataGridViewCellStyle, ByVal formattedValueTypeConverter As System.ComponentModel.TypeConverter, ByVal valueTypeConverter As System.ComponentModel.TypeConverter) As Object
+                Return CInt(Val(formattedValue))
+            End Function
+        End Class
+
         ''' <summary>Writes the windows whose level was changed to gemSecurity.</summary>
         Private Sub btnSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSave.Click
             grd.EndEdit()
+            ' The edited row's change reaches its DataRow only when the row's edit ends.
+            BindingContext(grd.DataSource).EndCurrentEdit()
             For Each row As DataRow In table.Rows
                 If row.RowState = DataRowState.Modified Then
                     cDBMisc.ExecSQLQuery("UPDATE gemSecurity SET SecurityLevel = @p0 WHERE WindowID = @p1", row("SecurityLevel"), row("WindowID"))
