@@ -114,6 +114,28 @@ Public Class StartTests
             main.Dispose()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub TheMainWindowFitsTheScreenAndKeepsTheKeysAndItsCaptionWhenTheLastWindowCloses()
+        Dim main As New MainWindow
+        Try
+            main.Show()
+            Application.DoEvents()
+            Assert.True(Screen.FromControl(main).WorkingArea.Contains(main.Bounds), main.Bounds.ToString())
+
+            main.Press(Keys.Alt Or Keys.M)
+            Dim masters As Form = main.MdiChildren.OfType(Of MasterForm)().Single()
+            Assert.EndsWith(" - " & masters.Text, main.Text)
+            masters.Close()
+            Application.DoEvents()
+            ' No window is left: the keys still reach the main window, whose caption names none.
+            Assert.True(main.ContainsFocus)
+            Assert.DoesNotContain(masters.Text, main.Text)
+        Finally
+            main.Hide()
+            main.Dispose()
+        End Try
+    End Sub
 End Class
 
 ''' <summary>The setup assistant a new company starts with.</summary>

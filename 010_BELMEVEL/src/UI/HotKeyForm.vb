@@ -23,5 +23,18 @@ Namespace UI
             Next
             Return MyBase.ProcessCmdKey(msg, keyData)
         End Function
+
+        ''' <summary>
+        ''' A closing MDI child hands the keyboard back to the form and raises MdiChildActivate (as
+        ''' Windows does; Mono does neither), so with no child left the hot keys still reach the form.
+        ''' </summary>
+        Protected Overrides Sub OnControlAdded(ByVal e As ControlEventArgs)
+            MyBase.OnControlAdded(e)
+            If TypeOf e.Control Is MdiClient Then AddHandler e.Control.ControlRemoved, Sub()
+                                                                                   If Disposing OrElse IsDisposed Then Return
+                                                                                   Focus()
+                                                                                   OnMdiChildActivate(EventArgs.Empty)
+                                                                               End Sub
+        End Sub
     End Class
 End Namespace

@@ -1097,6 +1097,8 @@ eh:
 
     ''' <summary>Opens the main window as the user last left it: maximised.</summary>
     Private Sub RestoreState()
+        ' The screen's working area first: without a window manager (Mono) maximising does nothing.
+        Me.Bounds = Screen.FromControl(Me).WorkingArea
         Me.WindowState = FormWindowState.Maximized
     End Sub
 
