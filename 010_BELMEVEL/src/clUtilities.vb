@@ -391,6 +391,7 @@ Friend Class BackupSettings
         MyBase.New(ConfigFile("BackupSettings"))
         ConfigName = "BackupSettings"
         AddDefault("BackupInterval", 1)
+        AddDefault("BackupLocation", System.IO.Path.Combine(GetApplicationDataPath(), "Backup"))
     End Sub
 
     Public Property LastBackupDate() As DateTime
@@ -409,8 +410,10 @@ Friend Class BackupSettings
 
     Public Property BackupLocation() As String
         Get
+            Return CStr(sSetting("BackupLocation"))
         End Get
         Set(ByVal Value As String)
+            sSetting("BackupLocation") = Value
         End Set
     End Property
 

@@ -40,7 +40,7 @@ Public Class frmCalendar
                 Dim task As DSTasks.TasksRow = items.Tasks.NewTasksRow()
                 task.TaskName = apt.Subject & " (" & apt.Start.ToString("g") & ")"
                 task.Type = TaskType.TaskNormal
-                task.Comment = apt.Location
+                task.Comment = apt.Description
                 items.Tasks.AddTasksRow(task)
                 Dim trigger As DSTasks.TriggersRow = items.Triggers.NewTriggersRow()
                 trigger.ID = 0 ' the Triggers table numbers it

@@ -64,7 +64,7 @@ Public Class CalendarTests
             main.Show()
             Dim calendar As Form = OpenCalendarFromTheHomePage(main)
             Dim storage As DevExpress.XtraScheduler.SchedulerStorage = CType(ScreenDriving.Field(calendar, "SchedulerStorage2"), DevExpress.XtraScheduler.SchedulerStorage)
-            storage.Appointments.Add(New DevExpress.XtraScheduler.Appointment(Now.AddMinutes(-1), Now.AddMinutes(30), "Call the bank") With {.Location = "Head office"})
+            storage.Appointments.Add(New DevExpress.XtraScheduler.Appointment(Now.AddMinutes(-1), Now.AddMinutes(30), "Call the bank") With {.Location = "Head office", .Description = "Ask about the overdraft"})
             storage.Appointments.Add(New DevExpress.XtraScheduler.Appointment(Now.AddDays(1), Now.AddDays(1).AddHours(1), "Stock count"))
             calendar.Close()
 
@@ -85,10 +85,44 @@ Public Class CalendarTests
             t.Dispose()
 
             Assert.Equal({"Call the bank (" & Now.AddMinutes(-1).ToString("g").Substring(0, 5)}, shown.Select(Function(s) s.Substring(0, 20)).ToArray())
-            Assert.Contains("Head office", shown(0))
+            Assert.Contains("Ask about the overdraft", shown(0))
+            Assert.DoesNotContain("Head office", shown(0))
         Finally
             main.Hide()
             main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AnAutomaticBackupFallingDueWhileTheProgramRunsIsTakenIntoTheFolderChosen()
+        Dim folder As String = IO.Path.Combine(db.DataFolder, "chosen-backups")
+        Dim settingsType As Type = GetType(MDIMain).Assembly.GetType("BELMEVEL.BackupSettings")
+        Activator.CreateInstance(settingsType, True).LastBackupDate = Now
+        ' Backup Options: the folder and a backup every day.
+        Using options As Form = CType(Activator.CreateInstance(GetType(MDIMain).Assembly.GetType("BELMEVEL.UI.DlgBackupOptions"), True), Form)
+            ScreenDriving.Answering(Sub(f)
+                                        CType(ScreenDriving.Field(f, "txtLocation"), TextBox).Text = folder
+                                        CType(ScreenDriving.Field(f, "chkAutoBackup"), CheckBox).Checked = True
+                                        CType(ScreenDriving.Field(f, "numInterval"), NumericUpDown).Value = 1
+                                        CType(ScreenDriving.Field(f, "btnOK"), Button).PerformClick()
+                                    End Sub, Sub() options.ShowDialog())
+        End Using
+        Dim settings As Object = Activator.CreateInstance(settingsType, True)
+        Try
+            ' The program starts again: the folder chosen is read back.
+            Assert.Equal(folder, New CustomPreferences().AutoBackupLocation)
+            WithMain(Sub(main)
+                         Dim timer As Timer = CType(ScreenDriving.Field(main, "tmrAutoBackup"), Timer)
+                         Assert.True(timer.Enabled)
+                         Assert.False(IO.Directory.Exists(folder))
+                         ' A day later the timer ticks.
+                         settings.LastBackupDate = Now.AddDays(-1)
+                         GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(timer, New Object() {EventArgs.Empty})
+                         Assert.Single(IO.Directory.GetFiles(folder, "HomeCo - *.bak"))
+                     End Sub)
+        Finally
+            settings.AutoBackup = False
+            gocustompreferences.AutoBackupLocation = IO.Path.Combine(db.DataFolder, "auto-backups")
         End Try
     End Sub
 

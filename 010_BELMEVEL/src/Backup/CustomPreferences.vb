@@ -1,4 +1,13 @@
 ''' <summary>The user's preferences the backup uses: where automatic backups go.</summary>
 Public Class CustomPreferences
-    Public AutoBackupLocation As String = System.IO.Path.Combine(GetApplicationDataPath(), "Backup")
+    ''' <summary>Kept in BackupSettings (BackupLocation), so it holds across restarts.</summary>
+    Public Property AutoBackupLocation As String
+        Get
+            Return New BackupSettings().BackupLocation
+        End Get
+        Set(ByVal value As String)
+            Dim settings As New BackupSettings
+            settings.BackupLocation = value
+        End Set
+    End Property
 End Class

@@ -25,9 +25,11 @@ Namespace UI
 
         Protected Overrides Sub OnFormClosed(ByVal e As FormClosedEventArgs)
             If DialogResult = DialogResult.OK Then
-                gocustompreferences.AutoBackupLocation = txtLocation.Text
                 settings.AutoBackup = chkAutoBackup.Checked
                 settings.BackupInterval = CInt(numInterval.Value)
+                ' Last: the preferences keep the location in the same settings file, which settings
+                ' (read when the dialog opened) would otherwise write over.
+                gocustompreferences.AutoBackupLocation = txtLocation.Text
             End If
             MyBase.OnFormClosed(e)
         End Sub

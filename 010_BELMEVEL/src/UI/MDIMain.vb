@@ -342,7 +342,7 @@ Partial Public Class MDIMain
                 SyncHelpWithActiveWindow()
                 BACKUPDIR()
                 tmrAutoBackup.Interval = GetAutoBackupInterval()
-                tmrAutoBackup.Enabled = HasToAutoBackup()
+                tmrAutoBackup.Enabled = True
                 Call SyncFirstRunPage()
                 If Not mIsBackupChecked Then
                     mIsBackupChecked = True
