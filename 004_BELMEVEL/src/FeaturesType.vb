@@ -119,6 +119,8 @@ Public Class FeaturesType
     Public Property WarnOnMismatchInVATRates As Boolean Implements IFeaturesType.WarnOnMismatchInVATRates
     Public Property VATApplicableFrom As Date Implements IFeaturesType.VATApplicableFrom
     Public Property VATTinNumber As String Implements IFeaturesType.VATTinNumber
+    ''' <summary>The VAT TIN under the composition scheme (the setup assistant's "VAT TIN (composition)").</summary>
+    Public Property VATTinComposition As String
     Public Property CalculateVATonMRP As Boolean Implements IFeaturesType.CalculateVATonMRP
     Public Property EnableServiceTax As Boolean Implements IFeaturesType.EnableServiceTax
     Public Property ActivateE1orE2Transaction As Boolean Implements IFeaturesType.ActivateE1orE2Transaction

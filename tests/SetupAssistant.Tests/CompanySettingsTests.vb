@@ -43,6 +43,8 @@ Public Class CompanySettingsTests
     Public Sub TaxSettingsEnteredInTheAssistantLoadBackAndCanBeAltered()
         Dim details As Control = Page("frmPage2", Nothing)
         Ctl(details, "txtCompanyName").Text = "Gamma Tax Co"
+        Ctl(details, "txtVATTinNo").Text = "27110000111V"
+        Ctl(details, "txtVATTINComposition").Text = "27110000222C"
         Keep(details)
         Dim excise As Control = Page("frmPage4", Nothing)
         CType(Ctl(excise, "CheckBox1"), CheckBox).Checked = True
@@ -74,6 +76,11 @@ Public Class CompanySettingsTests
                 Dim alter As Type = ProgramAssembly.GetType("BELMEVEL.UI.Wizard.SetupAssistant")
                 Using assistant As Form = CType(Activator.CreateInstance(alter, Flags, Nothing, New Object() {company.Features, company.TCSDetails, company.ServiceTaxDetails, company.FBTDetails, Nothing}, Nothing), Form)
                     assistant.Show()
+                    ' The VAT TINs show back, each under its own label.
+                    Dim detailsPage As Control = Page("frmPage2", assistant)
+                    Dim table As TableLayoutPanel = CType(Ctl(detailsPage, "TableLayoutPanel1"), TableLayoutPanel)
+                    Assert.Equal({"27110000111V", "27110000222C"}, {Ctl(detailsPage, "txtVATTinNo").Text, Ctl(detailsPage, "txtVATTINComposition").Text})
+                    Assert.Equal({"&VAT TIN:", "VAT TIN (composition):"}, {"txtVATTinNo", "txtVATTINComposition"}.Select(Function(n) table.GetControlFromPosition(0, table.GetRow(Ctl(detailsPage, n))).Text).ToArray())
                     Dim tcsPage As Control = Page("frmPageTCSDetails", assistant)
                     Assert.Equal("Circle 9", Ctl(tcsPage, "txtIncomeTaxCircle").Text)
                     Ctl(tcsPage, "txtIncomeTaxCircle").Text = "Circle 11"

@@ -1861,3 +1861,7 @@ FROM NEWSTOCKITEMORDER o LEFT JOIN tblStockItem s ON s.ID = o.StockItemID
 WHERE @AllWIP = 0 OR o.Status = 2
 ORDER BY o.OrderNumber
 GO
+-- i23: the setup assistant's "VAT TIN (composition)" box (010 frmPage2.SaveData / Load, FeaturesType.VATTinComposition),
+-- written and read back with the other CompanyFeatures columns by 004 SaveFeaturesDetails / LoadFeaturesDetails.
+ALTER TABLE CompanyFeatures ADD [VATTinComposition] nvarchar(255) NULL
+GO

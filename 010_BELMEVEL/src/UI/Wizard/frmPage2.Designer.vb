@@ -437,7 +437,7 @@ Partial Class frmPage2
         Me.lblSTNumber.Name = "lblSTNumber"
         Me.lblSTNumber.Size = New System.Drawing.Size(12, 13)
         Me.lblSTNumber.TabIndex = 56
-        Me.lblSTNumber.Text = "S&T#"
+        Me.lblSTNumber.Text = "&VAT TIN:"
         '
         'chkUseIndianVAT
         '

@@ -36,6 +36,7 @@ Friend Class frmPage2
                 Me.cboCountry.Text = .Country.ToString()
                 Me.chkUseIndianVAT.Checked = .UseIndianVAT
                 Me.txtVATTinNo.Text = .VATTinNumber
+                Me.txtVATTINComposition.Text = .VATTinComposition
                 If .VATApplicableFrom <> Nothing Then Me.dtApplicableFrom.DateTime = .VATApplicableFrom
                 Me.cboStateCode.EditValue = .StateCode
             End With
@@ -134,6 +135,7 @@ Friend Class frmPage2
             End If
             .UseIndianVAT = Me.chkUseIndianVAT.Checked
             .VATTinNumber = Me.txtVATTinNo.Text
+            .VATTinComposition = Me.txtVATTINComposition.Text
             .VATApplicableFrom = Me.dtApplicableFrom.DateTime
             If Me.cboStateCode.Enabled AndAlso Me.cboStateCode.EditValue IsNot Nothing Then .StateCode = CInt(Me.cboStateCode.EditValue)
         End With
