@@ -299,8 +299,13 @@ Public Class BaseReports
     ''' its text as body; Send hands what it gives back to the mail component (CSLMail).
     ''' </summary>
     Public Sub EMail()
-        Using dlg As New DlgEmail(New MailMessage With {.Subject = Text, .Body = GetReportText()})
-            If dlg.ShowDialog(Me) <> DialogResult.OK Then Return
+        EMail(Me, New MailMessage With {.Subject = Text, .Body = GetReportText()})
+    End Sub
+
+    ''' <summary>E-mails draft as the report's E-mail does (DlgEmail over owner, then CSLMail); the main window's Email Log File uses it too.</summary>
+    Public Shared Sub EMail(ByVal owner As IWin32Window, ByVal draft As MailMessage)
+        Using dlg As New DlgEmail(draft)
+            If dlg.ShowDialog(owner) <> DialogResult.OK Then Return
             Dim message As MailMessage = dlg.GetMailMessage()
             If message Is Nothing Then Return
             Dim mail As New CSLMail.CSLMailClass With {.MailTitle = message.Subject, .MailBody = message.Body,

@@ -247,6 +247,36 @@ Public Class ShellTests
     End Sub
 
     <Fact>
+    Public Sub EmailLogFileSendsTheProgramsLogThroughTheEmailDialog()
+        ' The program's log as its start sets it up: a log file the log writes to.
+        Dim file As String = Path.Combine(db.DataFolder, "BELMEVEL.log")
+        Dim appender As New log4net.Appender.FileAppender With {.File = file, .Layout = New log4net.Layout.PatternLayout("%message%newline"), .LockingModel = New log4net.Appender.FileAppender.MinimalLock}
+        appender.ActivateOptions()
+        log4net.Config.BasicConfigurator.Configure(appender)
+        LogManager.Log = log4net.LogManager.GetLogger("BELMEVEL")
+        BELMEVEL.UI.Resources.WriteLogEntry("Backup failed: disk full")
+        Dim outbox As String = CSLMail.CSLMailClass.OutboxFolder
+        Dim before As Integer = If(Directory.Exists(outbox), Directory.GetFiles(outbox).Length, 0)
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            main.Show()
+            Answering(Sub(f)
+                          CType(ScreenDriving.Field(f, "cboTo"), Control).Text = "support@example.com"
+                          CType(ScreenDriving.Field(f, "BarItem1"), Syncfusion.Windows.Forms.Tools.XPMenus.BarItem).PerformClick()
+                      End Sub, Sub() MenuEntry(main, "&Tools", "&Server", "Email Log File").PerformClick())
+
+            Assert.Equal(before + 1, Directory.GetFiles(outbox).Length)
+            Dim sent As String = IO.File.ReadAllText(Directory.GetFiles(outbox).OrderBy(Function(f) IO.File.GetLastWriteTime(f)).Last())
+            Assert.StartsWith("To: support@example.com" & Environment.NewLine & "Subject: Log file BELMEVEL.log", sent)
+            Assert.Contains("Backup failed: disk full", sent)
+        Finally
+            main.Hide()
+            main.Dispose()
+            log4net.LogManager.ResetConfiguration()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub UseASampleDBMakesTheSampleCompanyAndOpensIt()
         Try
             ClickLink("llbPracticeUsing")

@@ -10,6 +10,10 @@ Friend Module StartUp
     Public Sub Main()
         Application.EnableVisualStyles()
         Application.SetCompatibleTextRenderingDefault(False)
+        ' The program's log file, beside its settings (Email Log File sends it).
+        Dim logFile As New log4net.Appender.FileAppender With {.File = System.IO.Path.Combine(GetApplicationDataPath(), "BELMEVEL.log"), .Layout = New log4net.Layout.PatternLayout("%date %-5level %logger - %message%newline%exception"), .LockingModel = New log4net.Appender.FileAppender.MinimalLock}
+        logFile.ActivateOptions()
+        log4net.Config.BasicConfigurator.Configure(logFile)
         LogManager.Log = log4net.LogManager.GetLogger("BELMEVEL")
 
         Splasher.ShowThread()

@@ -923,7 +923,10 @@ eh:
 
     End Sub
 
+    ''' <summary>E-mails the program's log file (the file the log writes to) as the reports' E-mail does.</summary>
     Private Sub bbiEmailLogFile_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiEmailLogFile.ItemClick
+        Dim logFile As String = LogManager.Log.Logger.Repository.GetAppenders().OfType(Of log4net.Appender.FileAppender)().First().File
+        BELMEVEL.Reports.BaseReports.EMail(Me, New BELMEVEL.Reports.MailMessage With {.Subject = "Log file " & IO.Path.GetFileName(logFile), .Body = IO.File.ReadAllText(logFile)})
     End Sub
 
     Private Sub bbiOfflineSync_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiOfflineSync.ItemClick
