@@ -21,8 +21,32 @@ namespace Syncfusion.Windows.Forms.Tools.XPMenus
         public ImageList ImageList { get; set; }
         public bool MnemonicsEnabled { get; set; }
         public Form ParentForm { get; set; }
-        /// <summary>The form the bars belong to, and its bars; stored.</summary>
-        public Form Form { get; set; }
+        private Form form;
+
+        /// <summary>
+        /// The form the bars belong to, and its bars: once the form loads, each bar shows as a tool
+        /// strip of its items' texts, a click on one doing the item's Click.
+        /// </summary>
+        public Form Form
+        {
+            get { return form; }
+            set
+            {
+                form = value;
+                if (value != null) value.Load += (s, e) => ShowBars();
+            }
+        }
+
+        private void ShowBars()
+        {
+            foreach (Bar bar in Bars)
+            {
+                var strip = new ToolStrip { Name = bar.BarName, Dock = DockStyle.Top };
+                foreach (BarItem item in bar.Items)
+                    if (!(item is ParentBarItem)) strip.Items.Add(item.Text, null, (s, e) => item.PerformClick());
+                form.Controls.Add(strip);
+            }
+        }
         public List<Bar> Bars { get; } = new List<Bar>();
         public PopupMenu PopupMenu { get; set; }
         public bool ShowShortCutInToolTips { get; set; }
