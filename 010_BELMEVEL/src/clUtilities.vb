@@ -391,6 +391,7 @@ Friend Class BackupSettings
         MyBase.New(ConfigFile("BackupSettings"))
         ConfigName = "BackupSettings"
         AddDefault("BackupInterval", 1)
+        AddDefault("BackupLocation", System.IO.Path.Combine(GetApplicationDataPath(), "Backup"))
     End Sub
 
     Public Property LastBackupDate() As DateTime
@@ -409,8 +410,10 @@ Friend Class BackupSettings
 
     Public Property BackupLocation() As String
         Get
+            Return CStr(sSetting("BackupLocation"))
         End Get
         Set(ByVal Value As String)
+            sSetting("BackupLocation") = Value
         End Set
     End Property
 
@@ -671,6 +674,7 @@ Module modEventHandlers
                 End Using
             Case "detach"
                 Dim name As String = CompanyDatabaseName(DefaultMDBPath)
+                If name = "" Then MessageBox.Show("There is no company to detach.", CCaptionTPlusPlus, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 If name = "" OrElse MessageBox.Show("Detach the company database " & name & " from the server?", CCaptionTPlusPlus, MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then Return Nothing
                 Dim folder As String
                 Using helper As New SQLExpressHelper

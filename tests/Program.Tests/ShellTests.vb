@@ -100,6 +100,27 @@ Public Class ShellTests
     End Sub
 
     <Fact>
+    Public Sub WithNoCompanyYetBackupAndDetachOnTheStartScreenSaySoAndOpenNothing()
+        ' A first start: Open Company's setting as shipped, no company open.
+        Dim settings As Configuration.ApplicationSettingsBase = CType(GetType(CompanyAccount).Assembly.GetType("BELMEVEL.My.MySettings").GetProperty("Default").GetValue(Nothing), Configuration.ApplicationSettingsBase)
+        settings("DefaultMDBPath") = settings.Properties("DefaultMDBPath").DefaultValue
+        gCompany.Database = ""
+        Try
+            Dim shown As New List(Of String)
+            For Each link As String In {"lnkBackup", "lnkDetachDatabase"}
+                Answering(Sub(f)
+                              shown.Add(f.GetType().Name & ": " & CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(f)))
+                              f.Close()
+                          End Sub, Sub() ClickLink(link))
+            Next
+            Assert.Equal({"MessageBoxForm: There is no company to back up.", "MessageBoxForm: There is no company to detach."}, shown.ToArray())
+            Assert.Null(StartUpWizard.NextScreen)
+        Finally
+            gCompany.Database = "HomeCo"
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DetachOnTheStartScreenLeavesTheDatabaseFileForAttach()
         db.CreateCompanyDatabase("DetachCo")
         DefaultMDBPath = "DetachCo"
@@ -135,9 +156,12 @@ Public Class ShellTests
             MenuEntry(main, "&Tools", "S&ecurity").PerformClick()
             Dim profiles As Form = main.MdiChildren.Single(Function(f) f.GetType().Name = "frmSecurityProfiles")
             Dim grd As DataGridView = profiles.Controls.OfType(Of DataGridView)().Single()
-            Dim features As DataRowView = grd.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CType(r.DataBoundItem, DataRowView)).Single(Function(v) CStr(v("WindowText")) = "Others: Features")
-            features("SecurityLevel") = 0
-            features.EndEdit()
+            ' The level is chosen in the row's combo, as a user picks it.
+            grd.CurrentCell = grd.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(CType(r.DataBoundItem, DataRowView)("WindowText")) = "Others: Features").Cells(1)
+            grd.BeginEdit(True)
+            Dim combo As ComboBox = CType(grd.EditingControl, ComboBox)
+            Assert.Equal("3 Also delete", combo.Text)
+            combo.SelectedIndex = 0
             Click(ScreenDriving.Field(profiles, "btnSave"))
             Assert.Equal(0, CInt(db.Query("HomeCo", "SELECT SecurityLevel FROM gemSecurity WHERE WindowID = '" & WID.Others.Features & "'").Rows(0)(0)))
 
@@ -219,6 +243,36 @@ Public Class ShellTests
         Finally
             main.Hide()
             main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EmailLogFileSendsTheProgramsLogThroughTheEmailDialog()
+        ' The program's log as its start sets it up: a log file the log writes to.
+        Dim file As String = Path.Combine(db.DataFolder, "BELMEVEL.log")
+        Dim appender As New log4net.Appender.FileAppender With {.File = file, .Layout = New log4net.Layout.PatternLayout("%message%newline"), .LockingModel = New log4net.Appender.FileAppender.MinimalLock}
+        appender.ActivateOptions()
+        log4net.Config.BasicConfigurator.Configure(appender)
+        LogManager.Log = log4net.LogManager.GetLogger("BELMEVEL")
+        BELMEVEL.UI.Resources.WriteLogEntry("Backup failed: disk full")
+        Dim outbox As String = CSLMail.CSLMailClass.OutboxFolder
+        Dim before As Integer = If(Directory.Exists(outbox), Directory.GetFiles(outbox).Length, 0)
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            main.Show()
+            Answering(Sub(f)
+                          CType(ScreenDriving.Field(f, "cboTo"), Control).Text = "support@example.com"
+                          CType(ScreenDriving.Field(f, "BarItem1"), Syncfusion.Windows.Forms.Tools.XPMenus.BarItem).PerformClick()
+                      End Sub, Sub() MenuEntry(main, "&Tools", "&Server", "Email Log File").PerformClick())
+
+            Assert.Equal(before + 1, Directory.GetFiles(outbox).Length)
+            Dim sent As String = IO.File.ReadAllText(Directory.GetFiles(outbox).OrderBy(Function(f) IO.File.GetLastWriteTime(f)).Last())
+            Assert.StartsWith("To: support@example.com" & Environment.NewLine & "Subject: Log file BELMEVEL.log", sent)
+            Assert.Contains("Backup failed: disk full", sent)
+        Finally
+            main.Hide()
+            main.Dispose()
+            log4net.LogManager.ResetConfiguration()
         End Try
     End Sub
 

@@ -342,7 +342,7 @@ Partial Public Class MDIMain
                 SyncHelpWithActiveWindow()
                 BACKUPDIR()
                 tmrAutoBackup.Interval = GetAutoBackupInterval()
-                tmrAutoBackup.Enabled = HasToAutoBackup()
+                tmrAutoBackup.Enabled = True
                 Call SyncFirstRunPage()
                 If Not mIsBackupChecked Then
                     mIsBackupChecked = True
@@ -923,7 +923,10 @@ eh:
 
     End Sub
 
+    ''' <summary>E-mails the program's log file (the file the log writes to) as the reports' E-mail does.</summary>
     Private Sub bbiEmailLogFile_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiEmailLogFile.ItemClick
+        Dim logFile As String = LogManager.Log.Logger.Repository.GetAppenders().OfType(Of log4net.Appender.FileAppender)().First().File
+        BELMEVEL.Reports.BaseReports.EMail(Me, New BELMEVEL.Reports.MailMessage With {.Subject = "Log file " & IO.Path.GetFileName(logFile), .Body = IO.File.ReadAllText(logFile)})
     End Sub
 
     Private Sub bbiOfflineSync_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiOfflineSync.ItemClick
@@ -1097,6 +1100,8 @@ eh:
 
     ''' <summary>Opens the main window as the user last left it: maximised.</summary>
     Private Sub RestoreState()
+        ' The screen's working area first: without a window manager (Mono) maximising does nothing.
+        Me.Bounds = Screen.FromControl(Me).WorkingArea
         Me.WindowState = FormWindowState.Maximized
     End Sub
 
