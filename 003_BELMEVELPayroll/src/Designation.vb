@@ -52,6 +52,15 @@ Public Class Designation
         End Using
     End Function
 
+    ''' <summary>The stored designations (DesignationID, Designation), by name.</summary>
+    Public Shared Function List() As DataTable
+        Dim table As New DataTable
+        Using cn As SqlConnection = Open(), da As New SqlDataAdapter("SELECT DesignationID, Designation FROM Designation ORDER BY Designation", cn)
+            da.Fill(table)
+        End Using
+        Return table
+    End Function
+
     Private Shared Function Open() As SqlConnection
         Dim cn As New SqlConnection(BELMEVEL.SqlClientConnectionString(BELMEVEL.GetDatabase()))
         cn.Open()

@@ -38,6 +38,7 @@ Partial Class frmDesignationMaster
         'LblName
         '
         Me.LblName.Name = "LblName"
+        Me.LblName.Text = "Name"
         '
         'PanelMain
         '
@@ -58,13 +59,15 @@ Partial Class frmDesignationMaster
         '
         'PnlMainTwo
         '
-        Me.PnlMainTwo.Dock = System.Windows.Forms.DockStyle.Left
+        Me.PnlMainTwo.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.PnlMainTwo.Name = "PnlMainTwo"
+        Me.PnlMainTwo.Size = New System.Drawing.Size(300, 160)
         '
         'errPayroll
         '
         Me.errPayroll.ContainerControl = Me
         Me.PanelMain.Name = "PanelMain"
+        Me.PanelMain.MinimumSize = New System.Drawing.Size(300, 200)
         '
         'frmDesignationMaster
         '

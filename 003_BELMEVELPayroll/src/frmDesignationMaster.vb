@@ -144,6 +144,7 @@ Friend Class frmDesignationMaster
             If desg.Save() Then
                 Me.DisplayMessage("Designation saved.")
 
+                FillTree()
                 SetTreeViewIndex(desg.Pk, If(desg.AcNameUnder Is Nothing, 0, desg.AcNameUnder.Pk))
 
             Else
@@ -200,8 +201,29 @@ Friend Class frmDesignationMaster
         Me.TvwMain = New Landevel.UI.XpTreeView(Me.PnlMainTwo)
         Call FillCombo()
         Me.TvwMain.Nodes.Add(CStr(TPId.IDnone), "Designations").Tag = TPId.IDGroup
+        FillTree()
         Me.TvwMain.SelectedNode = Me.TvwMain.Nodes(0)
         Me.CreateNew()
+    End Sub
+
+    ''' <summary>Lists the stored designations under the tree's root, each keyed by its Pk.</summary>
+    Private Sub FillTree()
+        Dim root As TreeNode = Me.TvwMain.Nodes(0)
+        root.Nodes.Clear()
+        For Each row As DataRow In Designation.List().Rows
+            root.Nodes.Add(CStr(row("DesignationID")), CStr(row("Designation"))).Tag = TPId.IDMember
+        Next
+        root.Expand()
+    End Sub
+
+    ''' <summary>Choosing a designation in the tree shows it, to alter or delete.</summary>
+    Private Sub TvwMain_AfterSelect(ByVal sender As Object, ByVal e As TreeViewEventArgs) Handles TvwMain.AfterSelect
+        If e.Node.Tag <> TPId.IDMember Then Return
+        desg = Me.GetBizFactory.GetDesignation(CInt(e.Node.Name))
+        Me.ModeCA = eSaveModeType.Alter
+        Me.IsAddMode = False
+        Me.Text = desg.Name
+        Me.TxtName.Text = desg.Name
     End Sub
 
     ''' <summary>

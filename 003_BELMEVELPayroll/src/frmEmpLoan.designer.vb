@@ -58,10 +58,14 @@ Partial Class frmEmpLoan
         'LblExEmp
         '
         Me.LblExEmp.Name = "LblExEmp"
+        Me.LblExEmp.AutoSize = True
+        Me.LblExEmp.Text = "Employee"
         '
         'LblExLoan
         '
         Me.LblExLoan.Name = "LblExLoan"
+        Me.LblExLoan.AutoSize = True
+        Me.LblExLoan.Text = "Loan"
         '
         'TxtLoanAmt
         '
@@ -70,6 +74,8 @@ Partial Class frmEmpLoan
         'LblLoanAmt
         '
         Me.LblLoanAmt.Name = "LblLoanAmt"
+        Me.LblLoanAmt.AutoSize = True
+        Me.LblLoanAmt.Text = "Loan Amount"
         '
         'TxtInstallNo
         '
@@ -78,6 +84,8 @@ Partial Class frmEmpLoan
         'LblInstNo
         '
         Me.LblInstNo.Name = "LblInstNo"
+        Me.LblInstNo.AutoSize = True
+        Me.LblInstNo.Text = "No. of Installments"
         '
         'TxtIntRate
         '
@@ -86,6 +94,8 @@ Partial Class frmEmpLoan
         'LblIntRate
         '
         Me.LblIntRate.Name = "LblIntRate"
+        Me.LblIntRate.AutoSize = True
+        Me.LblIntRate.Text = "Interest Rate (%)"
         '
         'dtApplyDate
         '
@@ -98,10 +108,14 @@ Partial Class frmEmpLoan
         'LblSanctionDate
         '
         Me.LblSanctionDate.Name = "LblSanctionDate"
+        Me.LblSanctionDate.AutoSize = True
+        Me.LblSanctionDate.Text = "Sanction Date"
         '
         'LblApplyDate
         '
         Me.LblApplyDate.Name = "LblApplyDate"
+        Me.LblApplyDate.AutoSize = True
+        Me.LblApplyDate.Text = "Application Date"
         '
         'TxtCFAmt
         '
@@ -110,6 +124,8 @@ Partial Class frmEmpLoan
         'LblMaxCF
         '
         Me.LblMaxCF.Name = "LblMaxCF"
+        Me.LblMaxCF.AutoSize = True
+        Me.LblMaxCF.Text = "Max. Carry Forward"
         '
         'TableLayoutPanel1
         '

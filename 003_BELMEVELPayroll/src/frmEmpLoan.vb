@@ -21,6 +21,9 @@ Friend Class frmEmpLoan
 
     Public Sub CreateNew() Implements BELMEVEL.IDataEntry.CreateNew
         EmptyFill()
+        ' A new entry starts at the employee (not when the screen loads: the employee, still empty,
+        ' would then be checked as soon as the window is activated).
+        CmbEmp.Focus()
     End Sub
 
     Public Sub DeleteEntry() Implements BELMEVEL.IDataEntry.DeleteEntry
@@ -194,7 +197,6 @@ Friend Class frmEmpLoan
             Me.FillLoan()
             Me.FillEmployees(True)
             Me.WireEvents()
-            CmbEmp.Focus()
         Catch ex As Exception
             UtilMod.ShowErrorMessage("Error in empty filling data.", ex)
         End Try

@@ -51,9 +51,10 @@ Partial Friend Class frmEmployeeMaster : Inherits MasterBaseNew : Implements IDa
         ElseIf IsAttendanceMarked(m_pnlMaster.DataID) Then
             MessageBox.Show("This Employee Can not be Deleted. Attendance is already marked for this Employee in some days.", "Problem", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
-            ' The base delete runs first, then DeleteData removes this screen's own rows.
-            MyBase.DeleteEntry()
+            ' DeleteData removes this screen's own rows first: the base delete then starts a new
+            ' record, which clears the record's ID.
             DeleteData()
+            MyBase.DeleteEntry()
         End If
     End Sub
 
@@ -200,7 +201,8 @@ Partial Friend Class frmEmployeeMaster : Inherits MasterBaseNew : Implements IDa
     End Sub
 
     Private Function SaveData() As Boolean
-        ' 1. Check duplicate value
+        ' 1. Check duplicate value: another employee of the same name and number
+        m_pnlMaster.DataIDExists = view.Exists(txtFirst.Text.Trim(), TxtEmpNo.Text.Trim(), SQLOperator.And_Op, m_pnlMaster.DataID)
         If m_pnlMaster.DataIDExists = False Then
             ' 2. save data
             If view.Save(CInt(m_pnlMaster.DataID)) = True Then

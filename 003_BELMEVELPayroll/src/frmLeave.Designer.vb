@@ -248,6 +248,7 @@ Partial Class frmLeave
         Me.ClientSize = New System.Drawing.Size(518, 234)
         Me.Controls.Add(Me.PanelMain)
         Me.Name = "frmLeave"
+        Me.ShowInTaskbar = False
         Me.Text = "Leave Master"
         Me.Controls.SetChildIndex(Me.PanelMain, 0)
         Me.TableLayoutPanel1.ResumeLayout(False)

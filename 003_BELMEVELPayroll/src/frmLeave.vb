@@ -154,7 +154,6 @@ Friend Class frmLeave : Inherits MasterBaseNew : Implements IDataEntry, IWindowI
         Initializing = True
         MyBase.ManageTitle(cmbUnderView.Text, Me)
         FillComboFromView(cmbUnderView, New BOAL.LeaveView(), "LeaveName", "ID")
-        ShowInTaskbar = False
         Initializing = False
 
     End Sub

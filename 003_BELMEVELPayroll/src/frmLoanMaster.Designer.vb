@@ -55,9 +55,10 @@ Partial Class frmLoanMaster
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(358, 79)
+        Me.ClientSize = New System.Drawing.Size(358, 179)
         Me.Controls.Add(Me.PanelMain)
         Me.Name = "frmLoanMaster"
+        Me.ShowInTaskbar = False
         Me.Text = "Loan Master"
         Me.Controls.SetChildIndex(Me.PanelMain, 0)
         Me.PanelMain.ResumeLayout(False)

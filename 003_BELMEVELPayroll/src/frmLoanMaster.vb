@@ -120,7 +120,6 @@ Friend Class frmLoanMaster : Inherits MasterBaseNew : Implements IDataEntry, IWi
         Initializing = True
         MyBase.ManageTitle(cmbUnderView.Text, Me)
         FillComboFromView(cmbUnderView, New BOAL.LoanView(), "Name", "ID")
-        ShowInTaskbar = False
         MapReadWrite()
 
         Initializing = False

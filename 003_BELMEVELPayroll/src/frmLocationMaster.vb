@@ -125,7 +125,6 @@ Friend Class frmLocationMaster : Inherits MasterBaseNew : Implements IDataEntry,
         Initializing = True
         MyBase.ManageTitle(cmbUnderView.Text, Me)
         FillComboFromView(cmbUnderView, New BOAL.LocationView(), "Name", "ID")
-        ShowInTaskbar = False
         MapReadWrite()
 
         Initializing = False

@@ -528,9 +528,10 @@ Public Class MasterBaseNew
     End Sub
 
     ''' <summary>
-    ''' Setting e.Cancel to True keeps the form open.
+    ''' Setting e.Cancel to True keeps the form open (an input that fails its check does not).
     ''' </summary>
     Private Sub MasterBase_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        e.Cancel = False
         FormIsClosing(sender, e)
     End Sub
     Private Sub pnlTitle_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)

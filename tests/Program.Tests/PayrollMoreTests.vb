@@ -178,6 +178,88 @@ Public Class PayrollMoreTests
         Assert.Equal(New Date(2026, 9, 30), CDate(visas.Select("VisaNumber = 'UAE-778'")(0)("VisaExpiryDate")).Date)
     End Sub
 
+    <Fact>
+    Public Sub TheEmployeeMasterRefusesTheSameNameAndNumberAndDeletesTheEmployeeShown()
+        Dim shown As List(Of String) = InMainAnsweringYes(
+            Sub(main)
+                For Each entry As String In {"E-9", "E-9", "E-10"}
+                    Dim f As Form = OpenFromGallery(main, "Masters", "Employee")
+                    CType(Field(f, "txtFirst"), Control).Text = "Nikhil Rane"
+                    CType(Field(f, "TxtEmpNo"), Control).Text = entry
+                    Press(f, Keys.Control Or Keys.A)
+                    If entry = "E-10" Then Press(f, Keys.Alt Or Keys.D)
+                Next
+            End Sub)
+        Assert.Equal({"Save", "Duplicate", "Save"}, shown.Where(Function(c) c <> "Employee Master").ToArray())
+        Dim rows As DataTable = db.Query("HomeCo", "SELECT EmployeeID, VisaExpiryDate, BirthDate FROM EmployeeMaster WHERE FullName = 'Nikhil Rane'")
+        Assert.Equal("E-9", CStr(rows.Rows.Cast(Of DataRow)().Single()("EmployeeID")))
+        Assert.True(IsDBNull(rows.Rows(0)("VisaExpiryDate")) AndAlso IsDBNull(rows.Rows(0)("BirthDate")))
+    End Sub
+
+    <Fact>
+    Public Sub TheDesignationMasterListsTheSavedDesignationAndDeletesIt()
+        Dim listed As String() = Nothing
+        Dim shown As List(Of String) = InMainAnsweringYes(
+            Sub(main)
+                Dim f As Form = OpenFromGallery(main, "Masters", "Designation")
+                CType(Field(f, "TxtName"), Control).Text = "Rigger"
+                Press(f, Keys.Control Or Keys.A)
+                f = OpenFromGallery(main, "Masters", "Designation")
+                Dim tree As TreeView = CType(Field(f, "TvwMain"), TreeView)
+                listed = tree.Nodes(0).Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text).ToArray()
+                tree.SelectedNode = tree.Nodes(0).Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = "Rigger")
+                Assert.Equal("Rigger", CType(Field(f, "TxtName"), Control).Text)
+                Press(f, Keys.Alt Or Keys.D)
+                Assert.Empty(tree.Nodes(0).Nodes.Cast(Of TreeNode)().Where(Function(n) n.Text = "Rigger"))
+            End Sub)
+        Assert.Contains("Rigger", listed)
+        Assert.Empty(db.Query("HomeCo", "SELECT DesignationID FROM Designation WHERE Designation = 'Rigger'").Rows)
+        Assert.DoesNotContain(shown, Function(c) c.StartsWith("Error"))
+    End Sub
+
+    <Fact>
+    Public Sub TheDesignationMasterAsksForAMissingName()
+        Dim shown As List(Of String) = PayrollGalleryTests.InMain(
+            Sub(main)
+                Dim f As Form = OpenFromGallery(main, "Masters", "Designation")
+                CType(Field(f, "TxtName"), Control).Text = ""
+                Dim e As New System.ComponentModel.CancelEventArgs
+                f.GetType().GetMethod("TxtName_Validating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {f, e})
+                Assert.True(e.Cancel)
+            End Sub)
+        Assert.Equal({"Designation Master"}, shown.ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub TheEmployeeLoanScreenOpensWithItsLabelsAndNoMessage()
+        Dim labels As String() = Nothing
+        Dim shown As List(Of String) = PayrollGalleryTests.InMain(
+            Sub(main)
+                Dim f As Form = OpenFromGallery(main, "Masters", "Employee Loan")
+                Application.DoEvents()
+                labels = {"LblExEmp", "LblExLoan", "LblLoanAmt", "LblMaxCF"}.Select(Function(n) CType(Field(f, n), Control).Text).ToArray()
+            End Sub)
+        Assert.Empty(shown)
+        Assert.DoesNotContain("", labels)
+    End Sub
+
+    ''' <summary>Runs action in the main window, answering Yes to (and noting the captions of) the messages it shows.</summary>
+    Private Shared Function InMainAnsweringYes(ByVal action As Action(Of MDIMain)) As List(Of String)
+        Dim shown As New List(Of String)
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            main.Show()
+            Answering(Sub(q)
+                          shown.Add(q.Text)
+                          q.DialogResult = DialogResult.Yes
+                      End Sub, Sub() action(main))
+        Finally
+            main.Hide()
+            main.Dispose()
+        End Try
+        Return shown
+    End Function
+
     ''' <summary>Runs control c's protected handler name (as the user's action raises it).</summary>
     Private Shared Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
         c.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})

@@ -24,10 +24,11 @@ Namespace Cache.DMLCache
 
         ''' <summary>
         ''' What input ctl holds, as stored: a lookup list its value, a list the position chosen, a
-        ''' check box its state, a date its date (while enabled), other inputs their text; DBNull for
-        ''' nothing entered.
+        ''' check box its state, a date its date (while enabled and once entered), other inputs their
+        ''' text; DBNull for nothing entered.
         ''' </summary>
         Friend Function ValueOf(ByVal ctl As Control) As Object
+            If TypeOf ctl Is Landevel.UI.XpDateTimePicker2 AndAlso Not CType(ctl, Landevel.UI.XpDateTimePicker2).IsDirty Then Return DBNull.Value
             If TypeOf ctl Is Landevel.UI.XpLookUpComboBox Then
                 Dim v As Object = CType(ctl, Landevel.UI.XpLookUpComboBox).EditValue
                 Return If(v Is Nothing OrElse IsDBNull(v) OrElse CStr(v) = "" OrElse CStr(v) = "0", DBNull.Value, v)
