@@ -453,6 +453,9 @@ Partial Friend Class frmEmployeeMaster : Inherits MasterBaseNew : Implements IDa
         ' later takes its apply-from date from it.
         If m_pnlMaster.DataIDExists = False Then
             Me.dtJoiningDate.Validate()
+            ' It is taken as entered (the day shown), unlike the other dates, which stay empty
+            ' unless chosen.
+            Me.dtJoiningDate.IsDirty = True
         End If
         ' The screen starts on a new employee, its lists filled as choosing a view fills them.
         CreateNew()

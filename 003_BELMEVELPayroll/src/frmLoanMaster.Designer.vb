@@ -55,7 +55,7 @@ Partial Class frmLoanMaster
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(358, 179)
+        Me.ClientSize = New System.Drawing.Size(560, 179)
         Me.Controls.Add(Me.PanelMain)
         Me.Name = "frmLoanMaster"
         Me.ShowInTaskbar = False

@@ -55,7 +55,7 @@ Partial Class frmLocationMaster
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(354, 159)
+        Me.ClientSize = New System.Drawing.Size(560, 159)
         Me.Controls.Add(Me.PanelMain)
         Me.Name = "frmLocationMaster"
         Me.ShowInTaskbar = False
