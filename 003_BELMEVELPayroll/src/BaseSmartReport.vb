@@ -114,7 +114,8 @@ Friend Class BaseSmartReport
 
         strPath = GetFolderPath()
         strPath = strPath + "\Views\"
-        ' GetFiles throws if the Views folder does not exist.
+        ' The Views folder (where ShowDesigner saves the views) is made when there is none yet.
+        System.IO.Directory.CreateDirectory(strPath)
         strArrFiles = System.IO.Directory.GetFiles(strPath)
         For Each file As String In strArrFiles
             strName = System.IO.Path.GetFileName(file)

@@ -37,58 +37,58 @@ Public Class ParamPaymentAdvice : Implements IParamPaymentAdvice
 #Region "Funcations and variables related to IParamPaymentadvice"
     Public Property EmployeeClassID() As Integer Implements IParamPaymentAdvice.EmployeeClassID
         Get
-
+            Return mEmployeeClassID
         End Get
         Set(ByVal value As Integer)
-
+            mEmployeeClassID = value
         End Set
     End Property
     Public Property EmployeeID() As Integer Implements IParamPaymentAdvice.EmployeeID
         Get
-
+            Return mEmployeeID
         End Get
         Set(ByVal value As Integer)
-
+            mEmployeeID = value
         End Set
     End Property
     Public Property EndDate() As Date Implements IParamPaymentAdvice.EndDate
         Get
-
+            Return mEndDate
         End Get
         Set(ByVal value As Date)
-
+            mEndDate = value
         End Set
     End Property
     Public Property PrintFrom() As Date Implements IParamPaymentAdvice.PrintFrom
         Get
-
+            Return mPrintFrom
         End Get
         Set(ByVal value As Date)
-
+            mPrintFrom = value
         End Set
     End Property
     Public Property PrintTo() As Date Implements IParamPaymentAdvice.PrintTo
         Get
-
+            Return mPrintTo
         End Get
         Set(ByVal value As Date)
-
+            mPrintTo = value
         End Set
     End Property
     Public Property StartDate() As Date Implements IParamPaymentAdvice.StartDate
         Get
-
+            Return mStartDate
         End Get
         Set(ByVal value As Date)
-
+            mStartDate = value
         End Set
     End Property
     Public Property BankLedgerID() As Integer Implements IParamPaymentAdvice.BankLedgerID
         Get
-
+            Return mBankLedgerID
         End Get
         Set(ByVal value As Integer)
-
+            mBankLedgerID = value
         End Set
     End Property
 #End Region

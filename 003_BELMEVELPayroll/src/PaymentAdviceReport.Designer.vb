@@ -14,6 +14,49 @@ Partial Class PaymentAdviceReport
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.PageHeader = New DevExpress.XtraReports.UI.PageHeaderBand()
+        Me.Detail = New DevExpress.XtraReports.UI.DetailBand()
+        Me.Total = New DevExpress.XtraReports.UI.GroupFooterBand()
+        Me.lblTitle = New DevExpress.XtraReports.UI.XRLabel()
+        Me.lblSubject = New DevExpress.XtraReports.UI.XRLabel()
+        Me.PaymentAdviceDataset = New PaymentAdviceDataset()
+        '
+        'lblTitle
+        '
+        Me.lblTitle.Name = "lblTitle"
+        Me.lblTitle.Text = "Payment Advice"
+        Me.lblTitle.LocationFloat = New DevExpress.Utils.PointFloat(0!, 0!)
+        Me.lblTitle.SizeF = New System.Drawing.SizeF(650.0!, 25.0!)
+        '
+        'lblSubject
+        '
+        Me.lblSubject.Name = "lblSubject"
+        Me.lblSubject.LocationFloat = New DevExpress.Utils.PointFloat(0!, 30.0!)
+        Me.lblSubject.SizeF = New System.Drawing.SizeF(650.0!, 20.0!)
+        '
+        'PageHeader
+        '
+        Me.PageHeader.Name = "PageHeader"
+        Me.PageHeader.Height = 60
+        Me.PageHeader.Controls.Add(Me.lblTitle)
+        Me.PageHeader.Controls.Add(Me.lblSubject)
+        '
+        'Detail
+        '
+        Me.Detail.Name = "Detail"
+        '
+        'Total
+        '
+        Me.Total.Name = "Total"
+        '
+        'PaymentAdviceReport
+        '
+        Me.Name = "PaymentAdviceReport"
+        Me.DataSource = Me.PaymentAdviceDataset
+        Me.DataMember = "PaymentAdvice"
+        Me.Bands.Add(Me.PageHeader)
+        Me.Bands.Add(Me.Detail)
+        Me.Bands.Add(Me.Total)
     End Sub
 
     Friend WithEvents Detail As DevExpress.XtraReports.UI.DetailBand

@@ -144,6 +144,7 @@ Public Class frmPayrollGalleryNew
             Case BELMEVEL.WID.Payroll.Reports.PaySheet : Return New BaseGridReports(New rptPaySheet)
             Case BELMEVEL.WID.Payroll.Others.PaySlipTest : Return New BaseGridReports(New rptPaySlip)
             Case BELMEVEL.WID.Payroll.Reports.LoanRepayment : Return New BaseGridReports(New rptEmployeeLoanDetails)
+            Case BELMEVEL.WID.Payroll.Reports.PaymentAdvice : Return New BaseSmartReport(New PaymentAdviceReport)
             Case BELMEVEL.WID.Payroll.Reports.VisaExpiry : Return New BaseGridReports(New VisaExpiryReport With {.Options = New ParamExpatReports With {.ReportCaption = "Visa Expiry Report", .ShowAllEmployees = True, .StartDate = New Date(Today.Year, 1, 1), .EndDate = New Date(Today.Year, 12, 31)}})
             Case BELMEVEL.WID.Payroll.Reports.Masters : Return New BaseMasterReports
         End Select

@@ -154,6 +154,26 @@ Public Class PayrollGalleryTests
     End Sub
 
     <Fact>
+    Public Sub ThePaymentAdviceListsTheNetPayOfTheMonthWithTheAccountNumbers()
+        ' Bank clerks earn 25000 a month (whatever the days attended); the other employees' heads are not theirs.
+        db.Execute("HomeCo",
+            "INSERT INTO Designation (Designation) VALUES ('Bank Clerk')",
+            "INSERT INTO EmployeeMaster (EmployeeID, FullName, AccountNo, DesignationID) SELECT 'B-1', 'Pooja Nair', 'SB-101', DesignationID FROM Designation WHERE Designation = 'Bank Clerk'",
+            "INSERT INTO EmployeeMaster (EmployeeID, FullName, AccountNo, DesignationID) SELECT 'B-2', 'Imran Sheikh', 'SB-102', DesignationID FROM Designation WHERE Designation = 'Bank Clerk'",
+            "INSERT INTO PaymentHeads (Name, HeadType) VALUES ('Clerk Salary', 0)",
+            "INSERT INTO PaymentHeadFormula (PaymentHeadID, FormulaStartDate, ApplyToAll, DesignationID, FormulaType, FixAmount, AttendBased) SELECT h.ID, '2020-01-01', 0, d.DesignationID, 0, 25000, 0 FROM PaymentHeads h, Designation d WHERE h.Name = 'Clerk Salary' AND d.Designation = 'Bank Clerk'")
+        Dim advice As DataTable = Nothing, lines As String() = Nothing
+        InMain(Sub(main)
+                   Dim report As DevExpress.XtraReports.UI.XtraReport = CType(Field(OpenFromGallery(main, "Payment Advice"), "report"), BELMEVEL.Payroll.ISmartReport).GetReport()
+                   advice = report.DataSource.Tables("PaymentAdvice")
+                   lines = report.Bands.SelectMany(Function(b) b.Controls).Select(Function(c) c.Text).ToArray()
+               End Sub)
+        Assert.Equal({"Imran Sheikh SB-102 25000", "Pooja Nair SB-101 25000"}, advice.Select("EmpName IN ('Pooja Nair', 'Imran Sheikh')", "EmpName").Select(Function(r) r("EmpName") & " " & r("AccountNo") & " " & CDec(r("Amount")).ToString("0")).ToArray())
+        Assert.Contains("Pooja Nair", lines)
+        Assert.Contains("SB-102", lines)
+    End Sub
+
+    <Fact>
     Public Sub TheLoanTypeMasterSavesALoanType()
         InMain(Sub(main)
                    Dim f As Form = OpenFromGallery(main, "Masters", "Loan Types")

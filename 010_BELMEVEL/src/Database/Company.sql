@@ -1861,3 +1861,9 @@ FROM NEWSTOCKITEMORDER o LEFT JOIN tblStockItem s ON s.ID = o.StockItemID
 WHERE @AllWIP = 0 OR o.Status = 2
 ORDER BY o.OrderNumber
 GO
+
+-- i27: the payroll gallery's Payment Advice entry (003 frmPayrollGalleryNew opens WID.Payroll.Reports.PaymentAdvice, the
+-- payment advice of the month's pay sheet).
+INSERT INTO tblRightsMenus (fldID, fldText, fldFeature, fldEvent, fldParentMenu) VALUES
+('{3d5603c2-02d6-4b71-b8e5-0c5dc0e7f056}', 'Payment Advice', '', 'frmPayrollFeatures', 'mnuPayroll')
+GO
