@@ -40,12 +40,11 @@ Public Module Enums
         BankTransfer
     End Enum
 
-    ''' <summary>How a salary is paid out; Null means not chosen (frmPaymentStatus lists the others).</summary>
+    ''' <summary>Whether a salary is paid (the pay status frmPaymentStatus offers: Pending, Paid); Null means not chosen.</summary>
     Public Enum ePaymentType
         Null
-        Cash
-        Cheque
-        BankTransfer
+        Pending
+        Paid
     End Enum
 
     Public Enum eWorkStatus

@@ -17,8 +17,8 @@ Friend Class frmPaymentStatus
         Dim paymentType As Enums.ePaymentType
         cmbPayType.SelectedIndex = 0
         For Each paymentType In [Enum].GetValues(GetType(Enums.ePaymentType))
-            ' Null is left out of the list so it cannot be chosen.
-            If paymentType <> Enums.ePaymentType.Null Then
+            ' Null is left out of the list so it cannot be chosen; the designer already lists some.
+            If paymentType <> Enums.ePaymentType.Null AndAlso Not Me.cmbPayType.Properties.Items.Contains(paymentType.ToString) Then
                 Me.cmbPayType.Properties.Items.Add(paymentType.ToString)
             End If
         Next

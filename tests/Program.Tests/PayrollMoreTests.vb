@@ -243,6 +243,22 @@ Public Class PayrollMoreTests
         Assert.DoesNotContain("", labels)
     End Sub
 
+    <Fact>
+    Public Sub ThePaymentTypeDialogTakesThePayStatusChosen()
+        Dim items As String() = Nothing, chosen As Object = Nothing
+        Dim shown As List(Of String) = PayrollGalleryTests.InMain(
+            Sub(main)
+                Dim f As Form = OpenFromGallery(main, "Payment Type")
+                Dim list As ComboBox = CType(Field(f, "cmbPayType"), ComboBox)
+                items = list.Items.Cast(Of Object)().Select(Function(i) i.ToString()).ToArray()
+                list.SelectedIndex = list.FindStringExact("Paid")
+                CType(Field(f, "btnOk"), Button).PerformClick()
+                chosen = f.GetType().GetField("paymentType").GetValue(f)
+            End Sub)
+        Assert.Equal({"Pending", "Paid"}, items)
+        Assert.Equal("Paid", chosen.ToString())
+    End Sub
+
     ''' <summary>Runs action in the main window, answering Yes to (and noting the captions of) the messages it shows.</summary>
     Private Shared Function InMainAnsweringYes(ByVal action As Action(Of MDIMain)) As List(Of String)
         Dim shown As New List(Of String)
