@@ -25,15 +25,15 @@ Public Class PayrollGalleryTests
         Return main.MdiChildren.Except(before).Single()
     End Function
 
-    ''' <summary>Runs action in the main window, closing (and noting the captions of) the messages it shows.</summary>
-    Friend Shared Function InMain(ByVal action As Action(Of MDIMain)) As List(Of String)
+    ''' <summary>Runs action in the main window, closing (or answering yes) and noting the captions of the messages it shows.</summary>
+    Friend Shared Function InMain(ByVal action As Action(Of MDIMain), Optional ByVal answerYes As Boolean = False) As List(Of String)
         Dim shown As New List(Of String)
         Dim main As MDIMain = MDIMain.DefInstance
         Try
             main.Show()
             Answering(Sub(f)
                           shown.Add(f.Text)
-                          f.Close()
+                          If answerYes Then f.DialogResult = DialogResult.Yes Else f.Close()
                       End Sub, Sub() action(main))
         Finally
             main.Hide()

@@ -180,7 +180,7 @@ Public Class PayrollMoreTests
 
     <Fact>
     Public Sub TheEmployeeMasterRefusesTheSameNameAndNumberAndDeletesTheEmployeeShown()
-        Dim shown As List(Of String) = InMainAnsweringYes(
+        Dim shown As List(Of String) = PayrollGalleryTests.InMain(
             Sub(main)
                 For Each entry As String In {"E-9", "E-9", "E-10"}
                     Dim f As Form = OpenFromGallery(main, "Masters", "Employee")
@@ -189,7 +189,7 @@ Public Class PayrollMoreTests
                     Press(f, Keys.Control Or Keys.A)
                     If entry = "E-10" Then Press(f, Keys.Alt Or Keys.D)
                 Next
-            End Sub)
+            End Sub, answerYes:=True)
         Assert.Equal({"Save", "Duplicate", "Save"}, shown.Where(Function(c) c <> "Employee Master").ToArray())
         Dim rows As DataTable = db.Query("HomeCo", "SELECT EmployeeID, VisaExpiryDate, BirthDate FROM EmployeeMaster WHERE FullName = 'Nikhil Rane'")
         Assert.Equal("E-9", CStr(rows.Rows.Cast(Of DataRow)().Single()("EmployeeID")))
@@ -199,7 +199,7 @@ Public Class PayrollMoreTests
     <Fact>
     Public Sub TheDesignationMasterListsTheSavedDesignationAndDeletesIt()
         Dim listed As String() = Nothing
-        Dim shown As List(Of String) = InMainAnsweringYes(
+        Dim shown As List(Of String) = PayrollGalleryTests.InMain(
             Sub(main)
                 Dim f As Form = OpenFromGallery(main, "Masters", "Designation")
                 CType(Field(f, "TxtName"), Control).Text = "Rigger"
@@ -211,7 +211,7 @@ Public Class PayrollMoreTests
                 Assert.Equal("Rigger", CType(Field(f, "TxtName"), Control).Text)
                 Press(f, Keys.Alt Or Keys.D)
                 Assert.Empty(tree.Nodes(0).Nodes.Cast(Of TreeNode)().Where(Function(n) n.Text = "Rigger"))
-            End Sub)
+            End Sub, answerYes:=True)
         Assert.Contains("Rigger", listed)
         Assert.Empty(db.Query("HomeCo", "SELECT DesignationID FROM Designation WHERE Designation = 'Rigger'").Rows)
         Assert.DoesNotContain(shown, Function(c) c.StartsWith("Error"))
@@ -258,23 +258,6 @@ Public Class PayrollMoreTests
         Assert.Equal({"Pending", "Paid"}, items)
         Assert.Equal("Paid", chosen.ToString())
     End Sub
-
-    ''' <summary>Runs action in the main window, answering Yes to (and noting the captions of) the messages it shows.</summary>
-    Private Shared Function InMainAnsweringYes(ByVal action As Action(Of MDIMain)) As List(Of String)
-        Dim shown As New List(Of String)
-        Dim main As MDIMain = MDIMain.DefInstance
-        Try
-            main.Show()
-            Answering(Sub(q)
-                          shown.Add(q.Text)
-                          q.DialogResult = DialogResult.Yes
-                      End Sub, Sub() action(main))
-        Finally
-            main.Hide()
-            main.Dispose()
-        End Try
-        Return shown
-    End Function
 
     ''' <summary>Runs control c's protected handler name (as the user's action raises it).</summary>
     Private Shared Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
