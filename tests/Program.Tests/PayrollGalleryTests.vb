@@ -25,15 +25,15 @@ Public Class PayrollGalleryTests
         Return main.MdiChildren.Except(before).Single()
     End Function
 
-    ''' <summary>Runs action in the main window, closing (and noting the captions of) the messages it shows.</summary>
-    Friend Shared Function InMain(ByVal action As Action(Of MDIMain)) As List(Of String)
+    ''' <summary>Runs action in the main window, closing (or answering yes) and noting the captions of the messages it shows.</summary>
+    Friend Shared Function InMain(ByVal action As Action(Of MDIMain), Optional ByVal answerYes As Boolean = False) As List(Of String)
         Dim shown As New List(Of String)
         Dim main As MDIMain = MDIMain.DefInstance
         Try
             main.Show()
             Answering(Sub(f)
                           shown.Add(f.Text)
-                          f.Close()
+                          If answerYes Then f.DialogResult = DialogResult.Yes Else f.Close()
                       End Sub, Sub() action(main))
         Finally
             main.Hide()
@@ -151,6 +151,26 @@ Public Class PayrollGalleryTests
         Assert.Equal("Fitter Shop Floor 28 28000 11200 3360 39200 3360 35840", CStr(row("Designation")) & " " & CStr(row("Category")) & " " & String.Join(" ", New String() {"Paid Days", "Basic", "HRA", "PF", "Gross", "Deductions", "Net Pay"}.Select(Function(c) Amount(row(c)))))
         Dim lines As String() = slip.Select("Employee LIKE 'Mohan Das*'").Select(Function(r) CStr(r("Particulars")) & " " & Amount(r("Earnings")) & "/" & Amount(r("Deductions"))).ToArray()
         Assert.Equal(New String() {"Paid days 28 of 30 /", "Basic 28000/", "HRA 11200/", "PF /3360", "Total 39200/3360", "Net Pay 35840/"}, lines)
+    End Sub
+
+    <Fact>
+    Public Sub ThePaymentAdviceListsTheNetPayOfTheMonthWithTheAccountNumbers()
+        ' Bank clerks earn 25000 a month (whatever the days attended); the other employees' heads are not theirs.
+        db.Execute("HomeCo",
+            "INSERT INTO Designation (Designation) VALUES ('Bank Clerk')",
+            "INSERT INTO EmployeeMaster (EmployeeID, FullName, AccountNo, DesignationID) SELECT 'B-1', 'Pooja Nair', 'SB-101', DesignationID FROM Designation WHERE Designation = 'Bank Clerk'",
+            "INSERT INTO EmployeeMaster (EmployeeID, FullName, AccountNo, DesignationID) SELECT 'B-2', 'Imran Sheikh', 'SB-102', DesignationID FROM Designation WHERE Designation = 'Bank Clerk'",
+            "INSERT INTO PaymentHeads (Name, HeadType) VALUES ('Clerk Salary', 0)",
+            "INSERT INTO PaymentHeadFormula (PaymentHeadID, FormulaStartDate, ApplyToAll, DesignationID, FormulaType, FixAmount, AttendBased) SELECT h.ID, '2020-01-01', 0, d.DesignationID, 0, 25000, 0 FROM PaymentHeads h, Designation d WHERE h.Name = 'Clerk Salary' AND d.Designation = 'Bank Clerk'")
+        Dim advice As DataTable = Nothing, lines As String() = Nothing
+        InMain(Sub(main)
+                   Dim report As DevExpress.XtraReports.UI.XtraReport = CType(Field(OpenFromGallery(main, "Payment Advice"), "report"), BELMEVEL.Payroll.ISmartReport).GetReport()
+                   advice = report.DataSource.Tables("PaymentAdvice")
+                   lines = report.Bands.SelectMany(Function(b) b.Controls).Select(Function(c) c.Text).ToArray()
+               End Sub)
+        Assert.Equal({"Imran Sheikh SB-102 25000", "Pooja Nair SB-101 25000"}, advice.Select("EmpName IN ('Pooja Nair', 'Imran Sheikh')", "EmpName").Select(Function(r) r("EmpName") & " " & r("AccountNo") & " " & CDec(r("Amount")).ToString("0")).ToArray())
+        Assert.Contains("Pooja Nair", lines)
+        Assert.Contains("SB-102", lines)
     End Sub
 
     <Fact>

@@ -1865,3 +1865,8 @@ GO
 -- written and read back with the other CompanyFeatures columns by 004 SaveFeaturesDetails / LoadFeaturesDetails.
 ALTER TABLE CompanyFeatures ADD [VATTinComposition] nvarchar(255) NULL
 GO
+-- i27: the payroll gallery's Payment Advice entry (003 frmPayrollGalleryNew opens WID.Payroll.Reports.PaymentAdvice, the
+-- payment advice of the month's pay sheet).
+INSERT INTO tblRightsMenus (fldID, fldText, fldFeature, fldEvent, fldParentMenu) VALUES
+('{3d5603c2-02d6-4b71-b8e5-0c5dc0e7f056}', 'Payment Advice', '', 'frmPayrollFeatures', 'mnuPayroll')
+GO
