@@ -71,6 +71,7 @@ Public Class ExciseFormRG23D
     Public Sub New()
 
         MyBase.New()
+        SetHeader("Excise Form RG 23D")
     End Sub
 
 #End Region

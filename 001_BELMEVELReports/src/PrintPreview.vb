@@ -74,6 +74,9 @@ Partial Public Class frmPrintPreview
         If Not UtilityLibrary.LookAndFeel.IsRunningOnMono Then
             'On mono this causes a crash
             ppvPrintPreviewControl1.Document = CType(Me.pd, PrintDocument)
+        Else
+            ' There (no printer installed) the first page is drawn here and shown as the preview's picture.
+            ppvPrintPreviewControl1.BackgroundImage = Me.pd.DrawFirstPage()
         End If
     End Sub
 
@@ -123,7 +126,7 @@ Partial Public Class frmPrintPreview
 
     Private Sub bbiLast_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiLast.ItemClick
         ' StartPage is zero-based, so the last page is MaximumPage - 1.
-        Me.ppvPrintPreviewControl1.StartPage = Me.ppvPrintPreviewControl1.Document.PrinterSettings.MaximumPage - 1
+        Me.ppvPrintPreviewControl1.StartPage = Me.pd.PrinterSettings.MaximumPage - 1
     End Sub
 
     Private Sub bbiSinglePage_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiSinglePage.ItemClick
@@ -180,8 +183,10 @@ Partial Public Class frmPrintPreview
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.Escape Then
             Me.Close()
+            ' Escape is done with here, so it does not go on to the window below (the main window).
+            Return True
         End If
-        ' Returning False lets every key, Escape included, continue normal processing after Close.
+        ' Returning False lets every other key continue normal processing.
         Return False
     End Function
 

@@ -71,6 +71,8 @@ Public Class ReportsFactory
            frm.MdiParent = TryCast(App.MainForm, Form)
            frm.Show()
            report.UpdateReport()
+           ' A window that gives itself no caption is titled by its report.
+           If frm.Text = "" Then frm.Text = report.GetReportTitle()
            Return report
 	End Function
 #End Region

@@ -253,6 +253,7 @@ Public Class frmValueAddedTaxReturn
 
 
     Public Function GetReportTitle() As String Implements BELMEVEL.IReportForm.GetReportTitle
+        Return "Value Added Tax Return"
     End Function
 
     Public Function GetDateRange() As String Implements BELMEVEL.IReportForm.GetDateRange

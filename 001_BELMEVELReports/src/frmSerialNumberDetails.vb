@@ -378,8 +378,11 @@ Public Class SerialNumberHistoryData
 
     End Property
 
-    ''' <summary>The vouchers of the options' serial number of the options' stock item.</summary>
+    ''' <summary>The vouchers of the options' serial number (the first in the books when none is set, as from the gallery) of the options' stock item.</summary>
     Private Function PutSerialNumberData() As Collection.SerialNumberDetails.VoucherData
+
+        Dim all As Collection.SerialNumberDetails.VoucherData = SerialNumberDetailData.SerialNumberRows(DisplayOptions.StockItemID, "")
+        If String.IsNullOrEmpty(DisplayOptions.SerialNumber) AndAlso all.VoucherRows.Count > 0 Then DisplayOptions.SerialNumber = CType(all.VoucherRows(0), Collection.SerialNumberDetails.VoucherRow).SerialNumber
 
         Return SerialNumberDetailData.SerialNumberRows(DisplayOptions.StockItemID, DisplayOptions.SerialNumber)
 

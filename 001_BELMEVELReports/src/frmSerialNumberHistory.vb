@@ -217,11 +217,12 @@ Public Class frmSerialNumberHistory
             Me.grd(r, ECOL.Rate).Text = row.Rate.ToString("0.00")
             Me.grd(r, ECOL.Amount).Text = row.Amount.ToString("0.00")
         Next
+        Me.Text = Me.GetReportTitle()
 
     End Sub
 
     Public Function GetReportTitle() As String Implements IReportForm.GetReportTitle
-        Return ""
+        Return "Serial Number History: " & CType(Me.Options, ParamSerialNumberHistory).SerialNumber
     End Function
 
     Public Function GetDateRange() As String Implements IReportForm.GetDateRange

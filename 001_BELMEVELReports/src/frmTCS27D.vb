@@ -97,6 +97,7 @@ Partial Public Class frmTCS27D
     ''' </summary>
     <Obsolete()> _
     Public Function GetReportTitle() As String Implements IReportForm.GetReportTitle
+        Return "TCS Form 27D"
     End Function
 
     Public Sub ResizeToFit() Implements IReportForm.ResizeToFit

@@ -115,6 +115,7 @@ Partial Public Class frmTCSChallan
     ''' </summary>
     <Obsolete()> _
     Public Function GetReportTitle() As String Implements IReportForm.GetReportTitle
+        Return "TCS Challan"
     End Function
 
     Public Sub ResizeToFit() Implements IReportForm.ResizeToFit

@@ -136,8 +136,10 @@ Public Class ReportsR24MoreTests
     <Fact>
     Public Sub R26ItemMonthlySummaryShowsEachMonthsMovementAndF12SetsThePeriod()
         ReportsR24Tests.WithMain(Sub(main)
-                                     Dim report As Form = ReportsR24Tests.Open("StockItemMonthlySummary")
+                                     OpenGalleryEntry(Of BELMEVEL.UI.ReportForm)(main, Keys.Alt Or Keys.R, "StockItemMonthlySummary")
+                                     Dim report As Form = main.MdiChildren.OfType(Of frmStockItemMonthlySummary)().Single()
                                      Assert.Equal("Stock Item Monthly Summary: Gadget B", report.Text)
+                                     Assert.EndsWith(" - Stock Item Monthly Summary: Gadget B", main.Text)
                                      Dim cols As Integer() = Enumerable.Range(1, 7).ToArray()
                                      Assert.Equal({"December 2026 5.00 500.00 2.00 186.67 13.00 1,213.33", "January 2027 2.00 200.00 0.00 0.00 15.00 1,411.76", "Grand Total 7.00 700.00 2.00 186.67"}, ReportsR24Tests.Rows(Grid(report, "grd"), cols))
                                      ReportsR24Tests.Customize(main, Sub(dlg) ReportsR24Tests.Period(dlg, New Date(2026, 12, 1), New Date(2026, 12, 31)))
@@ -157,6 +159,24 @@ Public Class ReportsR24MoreTests
                                      ReportsR24Tests.Customize(main, Sub(dlg) CType(Field(dlg, "chkShowAmount"), CheckBox).Checked = True)
                                      Assert.Equal("Gadget B 1,420.00 200.00 500.00 0.00 0.00 720.00", ReportsR24Tests.Rows(Grid(report, "grd"), cols)(0))
                                  End Sub)
+    End Sub
+
+    ''' <summary>R42 duty payable (a printed report) shows its page in its preview, with the report's heading drawn, and the preview's own Close ends it.</summary>
+    <Fact>
+    Public Sub R42DutyPayableShowsItsPageInAPreviewThatClosesFromItself()
+        Dim inked As Integer = -1
+        ReportsR24Tests.WithMain(Sub(main)
+                                     ReportsR24Tests.Answer(Of Form)(Sub() OpenGalleryEntry(Of BELMEVEL.UI.ReportForm)(main, Keys.Alt Or Keys.R, "DutyPayableReport"),
+                                                                     Sub(box)
+                                                                         Dim page As Control = box.Controls.OfType(Of DevExpress.XtraPrinting.Control.PrintControl)().Single()
+                                                                         Using picture As New Drawing.Bitmap(page.Width, page.Height)
+                                                                             page.DrawToBitmap(picture, New Drawing.Rectangle(0, 0, page.Width, page.Height))
+                                                                             inked = Enumerable.Range(0, picture.Height \ 2).Sum(Function(y) Enumerable.Range(0, picture.Width).Count(Function(x) picture.GetPixel(x, y).GetBrightness() < 0.3))
+                                                                         End Using
+                                                                         box.Controls.OfType(Of Button)().Single(Function(b) b.Text = "Close").PerformClick()
+                                                                     End Sub)
+                                 End Sub)
+        Assert.True(inked > 500, "the page shows no report: " & inked)
     End Sub
 
     <Fact>

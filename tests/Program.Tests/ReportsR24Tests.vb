@@ -136,6 +136,8 @@ Public Class ReportsR24Tests
     Public Sub R31ReOrderStatusNetsClosingStockWithPendingOrders()
         WithMain(Sub(main)
                      Dim report As Form = Open("ReOrderStatus")
+                     Assert.Equal("Re-Order Status", report.Text)
+                     Assert.EndsWith(" - Re-Order Status", main.Text)
                      Dim grd As Syncfusion.Windows.Forms.Grid.GridControl = CType(Field(report, "grd"), Syncfusion.Windows.Forms.Grid.GridControl)
                      Assert.Equal({"Gadget B 15 6 0 21", "Widget A 23 0 10 13"}, Rows(grd, 2, 3, 4, 5, 6))
                      Customize(main, Sub(dlg) CType(Field(dlg, "chkReorderOnly"), CheckBox).Checked = True)
@@ -201,7 +203,7 @@ Public Class ReportsR24Tests
                      Dim before As Integer = If(IO.Directory.Exists(outbox), IO.Directory.GetFiles(outbox).Length, 0)
                      Answer(Of DlgEmail)(AddressOf report.EMail, Sub(dlg)
                                                                     CType(Field(dlg, "cboTo"), Control).Text = "buyer@example.com"
-                                                                    CType(Field(dlg, "BarItem1"), Syncfusion.Windows.Forms.Tools.XPMenus.BarItem).PerformClick()
+                                                                    dlg.Controls.OfType(Of ToolStrip)().Single().Items.Cast(Of ToolStripItem)().Single(Function(b) b.Text = "Send").PerformClick()
                                                                 End Sub)
                      Dim sent As String = IO.File.ReadAllText(IO.Directory.GetFiles(outbox).OrderBy(Function(f) IO.File.GetLastWriteTime(f)).Last())
                      Assert.Equal(before + 1, IO.Directory.GetFiles(outbox).Length)
@@ -212,7 +214,17 @@ Public Class ReportsR24Tests
                      Dim preview As frmPrintPreview = Application.OpenForms.OfType(Of frmPrintPreview)().Single()
                      Assert.Same(report.ActiveGrid, preview.grd)
                      Assert.Equal("Print Preview: Stock Vouchers: Gadget B", preview.Text)
-                     preview.Close()
+                     Dim page As PrintPreviewControl = CType(Field(preview, "ppvPrintPreviewControl1"), PrintPreviewControl)
+                     Dim waited As Date = Now.AddSeconds(10)
+                     While page.BackgroundImage Is Nothing AndAlso Now < waited
+                         Application.DoEvents()
+                     End While
+                     Assert.NotNull(page.BackgroundImage)
+                     Dim picture As Drawing.Bitmap = CType(page.BackgroundImage, Drawing.Bitmap)
+                     Assert.True(Enumerable.Range(0, 300).Sum(Function(y) Enumerable.Range(0, picture.Width).Count(Function(x) picture.GetPixel(x, y).GetBrightness() < 0.3)) > 200, "the preview's page is empty")
+                     CType(Field(preview, "bbiLast"), DevExpress.XtraBars.BarButtonItem).PerformClick()
+                     Assert.True(CBool(preview.GetType().GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(preview, New Object() {New Message, Keys.Escape})), "Escape goes on past the preview")
+                     Assert.True(preview.IsDisposed)
                  End Sub)
     End Sub
 
@@ -241,6 +253,12 @@ Public Class ReportsR24Tests
                  End Sub)
         Assert.Equal("23.0000 43.3333 996.6700", db.Query("StockCo2027", "SELECT Openingbalance, Openingrate, Openingvalue FROM tblStockItem WHERE Name = 'Widget A'").Rows(0).ItemArray.Select(Function(v) CDec(v).ToString("0.0000")).Aggregate(Function(a, b) a & " " & b))
         Assert.Equal(1760D, CDec(db.Query("StockCo2027", "SELECT OpeningBalance FROM LEDGER WHERE Name = 'Customer Alpha'").Rows(0)(0)))
+
+        ' A next period's company not made yet is made first, over the year after StockCo's period, then takes the balances.
+        db.ExecuteWith("StockCo", "INSERT INTO tblAccountingPeriods (FiscalPeriodID, FiscalPeriod, StartDate, EndDate) VALUES (1, '2026-2027', '2026-04-01', '2027-03-31')")
+        WithMain(Sub(main) Answering(New Queue(Of String)({"StockCo 2028"}), Sub() CType(Field(main, "bbiYearEnd"), DevExpress.XtraBars.BarButtonItem).PerformClick()))
+        Assert.Equal(1760D, CDec(db.Query("StockCo_2028", "SELECT OpeningBalance FROM LEDGER WHERE Name = 'Customer Alpha'").Rows(0)(0)))
+        Assert.Equal(New Date(2027, 4, 1), CDate(db.Query("StockCo_2028", "SELECT StartDate FROM tblAccountingPeriods").Rows(0)(0)))
     End Sub
 
     ''' <summary>Each report of R24-R43 the gallery lists opens: no exception leaves it (the program would ask to end), only its own notes show.</summary>

@@ -94,15 +94,18 @@ Public Class SerialNumberTests
         Dim ids As Dictionary(Of String, Integer) = db.Query("HomeCo", "SELECT ID, Name FROM LEDGER WHERE Name LIKE 'Report %' UNION ALL SELECT ID, Name FROM tblStockItem WHERE Name IN ('Tablet SN', 'Watch SN')").Rows.Cast(Of DataRow)().ToDictionary(Function(r) CStr(r("Name")), Function(r) CInt(r("ID")))
         VoucherJobsTests.WithMain(Sub(main)
                                       Dim v As New SalesVoucher With {.VoucherTypeID = 5, .VoucherNumber = "SN-R", .VoucherDate = New Date(2026, 12, 12), .PartyName = "Report Buyer"}
-                                      Dim sales As New AccountingAllocation With {.LedgerID = ids("Report Sales"), .Amount = 700D}
-                                      For Each item As Object() In {New Object() {"Tablet SN", 300D, "T-1"}, New Object() {"Watch SN", 400D, "W-1"}}
-                                          Dim line As New InventoryAllocation With {.StockItemID = ids(CStr(item(0))), .Quantity = 1D, .Rate = CDec(item(1)), .Amount = CDec(item(1))}
-                                          Dim batch As New BatchAllocation With {.GodownName = "Main Location", .Quantity = 1D}
-                                          CType(batch.List_SerialNo, SerialNumbers).Add(New SerialNumber(CStr(item(2))))
+                                      Dim sales As New AccountingAllocation With {.LedgerID = ids("Report Sales"), .Amount = 1000D}
+                                      For Each item As Object() In {New Object() {"Tablet SN", 300D, "T-1", "T-2"}, New Object() {"Watch SN", 400D, "W-1"}}
+                                          Dim count As Integer = item.Length - 2
+                                          Dim line As New InventoryAllocation With {.StockItemID = ids(CStr(item(0))), .Quantity = count, .Rate = CDec(item(1)), .Amount = count * CDec(item(1))}
+                                          Dim batch As New BatchAllocation With {.GodownName = "Main Location", .Quantity = count}
+                                          For Each number As Object In item.Skip(2)
+                                              CType(batch.List_SerialNo, SerialNumbers).Add(New SerialNumber(CStr(number)))
+                                          Next
                                           line.List_BatchAllocations.Add(batch)
                                           sales.List_InventoryAllocations.Add(line)
                                       Next
-                                      v.LIST_ACCOUNTINGALLOCATIONS.Add(New AccountingAllocation With {.LedgerID = ids("Report Buyer"), .Amount = 700D, .IsDeemedPositive = True})
+                                      v.LIST_ACCOUNTINGALLOCATIONS.Add(New AccountingAllocation With {.LedgerID = ids("Report Buyer"), .Amount = 1000D, .IsDeemedPositive = True})
                                       v.LIST_ACCOUNTINGALLOCATIONS.Add(sales)
                                       v.Save()
 
@@ -110,10 +113,17 @@ Public Class SerialNumberTests
                                       Dim report As Form = ReportsR24Tests.Open("SerialNumberDetails")
                                       Dim grd As Syncfusion.Windows.Forms.Grid.GridControl = CType(Field(report, "grd"), Syncfusion.Windows.Forms.Grid.GridControl)
                                       Dim mine = Function() ReportsR24Tests.Rows(grd, 1, 2, 3, 4, 7, 11, 12).Where(Function(r) r.Contains("SN-R")).ToArray()
-                                      Assert.Equal({"Tablet SN T-1 12-Dec-2026 Report Buyer SN-R 300.00 300.00", "Watch SN W-1 12-Dec-2026 Report Buyer SN-R 400.00 400.00"}, mine())
+                                      ' Each serial number is one unit of its line: its share of the line's amount.
+                                      Assert.Equal({"Tablet SN T-1 12-Dec-2026 Report Buyer SN-R 300.00 300.00", "Tablet SN T-2 12-Dec-2026 Report Buyer SN-R 300.00 300.00", "Watch SN W-1 12-Dec-2026 Report Buyer SN-R 400.00 400.00"}, mine())
                                       ReportsR24Tests.Customize(main, Sub(dlg) CType(Field(dlg, "cboStockItem"), BELMEVEL.UI.Controls.AutoCompleteCombo).SelectedValue = ids("Watch SN"))
                                       Assert.Equal({"Watch SN W-1 12-Dec-2026 Report Buyer SN-R 400.00 400.00"}, mine())
                                       report.Close()
+
+                                      ' The history from the gallery is of one serial number (the first in the books), as its title says.
+                                      Dim history As Form = ReportsR24Tests.Open("SerialNumberHistory")
+                                      Dim serial As String = history.Text.Substring("Serial Number History: ".Length)
+                                      Assert.Equal(CInt(db.Query("HomeCo", "SELECT COUNT(*) FROM BatchSerialNumbers WHERE Name = '" & serial & "'").Rows(0)(0)), ReportsR24Tests.Rows(CType(Field(history, "grd"), Syncfusion.Windows.Forms.Grid.GridControl), 1).Length)
+                                      history.Close()
                                   End Sub)
     End Sub
     <Fact>

@@ -441,6 +441,11 @@ Partial Public Class MDIMain
         Cursor.Current = Cursors.WaitCursor
         Call SyncHelpWithActiveWindow()
         Call SetCaptions()
+        ' The caption follows the active screen's title, also when the screen retitles itself (a report once it has run).
+        If Me.ActiveMdiChild IsNot Nothing Then
+            RemoveHandler Me.ActiveMdiChild.TextChanged, AddressOf ActiveScreen_TextChanged
+            AddHandler Me.ActiveMdiChild.TextChanged, AddressOf ActiveScreen_TextChanged
+        End If
         If BELMEVEL.Resources.IsConnectedToInternet Then
             If Me.ActiveMdiChild IsNot Nothing Then
                 If Me.ActiveMdiChild Is BELMEVEL.UI.TaskTrackerForm.DefInstance Or Me.ActiveMdiChild Is BELMEVEL.UI.TowerTracker.DefInstance Then
@@ -942,12 +947,24 @@ eh:
 
     ''' <summary>
     ''' Tools > Year-End Process: carries the open company's closing balances (ledgers, stock items)
-    ''' into the company of the next period named (its database, made with File > New).
+    ''' into the company of the next period named (its database; made here when there is none of that name).
     ''' </summary>
     Private Sub bbiYearEnd_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiYearEnd.ItemClick
         Dim destination As String = InputBox("The company of the next period (its database name):", "Year-End Process").Trim()
         If destination = "" Then Return
-        Using process As New BELMEVEL.Reports.YearEndProcess(GetDatabase(), destination)
+        Dim source As String = GetDatabase()
+        If CInt(cDBMisc.ExecuteQueryReturnField("SELECT COUNT(*) FROM master..sysdatabases WHERE name = @p0", destination)) = 0 Then
+            ' There is none of that name yet: it is made as a new company is (the setup assistant's steps, as the sample company is
+            ' made), over the year after this company's last period, and is the company opened next; this company stays open.
+            Dim lastDay As Date = CDate(cDBMisc.ExecuteQueryReturnField("SELECT MAX(EndDate) FROM tblAccountingPeriods"))
+            Using wizard As New UI.Wizard.SetupAssistant(New FeaturesType With {.Name = destination, .FinancialYearFrom = lastDay.AddDays(1), .FinancialYearTo = lastDay.AddYears(1), .BooksBeginningFrom = lastDay.AddDays(1)}, Nothing, Nothing, Nothing, Nothing)
+                If Not wizard.CreateNewCompany() Then Return
+                wizard.PostCreateTasks()
+            End Using
+            destination = GetDatabase()
+            gCompany.Database = source
+        End If
+        Using process As New BELMEVEL.Reports.YearEndProcess(source, destination)
             process.UpdateAllOpeningBalances()
         End Using
         MsgBox("The closing balances were carried into " & destination & ".", MsgBoxStyle.Information, "Year-End Process")
@@ -1184,6 +1201,10 @@ eh:
         Catch ex As Exception
             DisplayException(ex)
         End Try
+    End Sub
+
+    Private Sub ActiveScreen_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If sender Is Me.ActiveMdiChild Then SetCaptions()
     End Sub
 
     ''' <summary>Titles the main window after the program, the open company and the active screen.</summary>

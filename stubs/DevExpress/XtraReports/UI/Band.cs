@@ -4,7 +4,7 @@ namespace DevExpress.XtraReports.UI
 {
     public class Band : XRControl
     {
-        /// <summary>The band's height; stored.</summary>
-        public int Height { get; set; }
+        /// <summary>The band's height (its HeightF, in the band's units).</summary>
+        public int Height { get { return (int)HeightF; } set { HeightF = value; } }
     }
 }
