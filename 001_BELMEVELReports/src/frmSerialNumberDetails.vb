@@ -138,7 +138,7 @@ Public Class frmSerialNumberDetails
             End With
 
             serialHistory.RefreshReport(serialHistory)
-            serialHistory.Show()
+            ShowForm(serialHistory)
 
 
         End If
