@@ -381,8 +381,10 @@ Public Class SerialNumberHistoryData
     ''' <summary>The vouchers of the options' serial number (the first in the books when none is set, as from the gallery) of the options' stock item.</summary>
     Private Function PutSerialNumberData() As Collection.SerialNumberDetails.VoucherData
 
-        Dim all As Collection.SerialNumberDetails.VoucherData = SerialNumberDetailData.SerialNumberRows(DisplayOptions.StockItemID, "")
-        If String.IsNullOrEmpty(DisplayOptions.SerialNumber) AndAlso all.VoucherRows.Count > 0 Then DisplayOptions.SerialNumber = CType(all.VoucherRows(0), Collection.SerialNumberDetails.VoucherRow).SerialNumber
+        If String.IsNullOrEmpty(DisplayOptions.SerialNumber) Then
+            Dim all As Collection.SerialNumberDetails.VoucherData = SerialNumberDetailData.SerialNumberRows(DisplayOptions.StockItemID, "")
+            If all.VoucherRows.Count > 0 Then DisplayOptions.SerialNumber = CType(all.VoucherRows(0), Collection.SerialNumberDetails.VoucherRow).SerialNumber
+        End If
 
         Return SerialNumberDetailData.SerialNumberRows(DisplayOptions.StockItemID, DisplayOptions.SerialNumber)
 
