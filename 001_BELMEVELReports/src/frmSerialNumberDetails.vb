@@ -138,7 +138,7 @@ Public Class frmSerialNumberDetails
             End With
 
             serialHistory.RefreshReport(serialHistory)
-            serialHistory.Show()
+            ShowForm(serialHistory)
 
 
         End If
@@ -378,8 +378,13 @@ Public Class SerialNumberHistoryData
 
     End Property
 
-    ''' <summary>The vouchers of the options' serial number of the options' stock item.</summary>
+    ''' <summary>The vouchers of the options' serial number (the first in the books when none is set, as from the gallery) of the options' stock item.</summary>
     Private Function PutSerialNumberData() As Collection.SerialNumberDetails.VoucherData
+
+        If String.IsNullOrEmpty(DisplayOptions.SerialNumber) Then
+            Dim all As Collection.SerialNumberDetails.VoucherData = SerialNumberDetailData.SerialNumberRows(DisplayOptions.StockItemID, "")
+            If all.VoucherRows.Count > 0 Then DisplayOptions.SerialNumber = CType(all.VoucherRows(0), Collection.SerialNumberDetails.VoucherRow).SerialNumber
+        End If
 
         Return SerialNumberDetailData.SerialNumberRows(DisplayOptions.StockItemID, DisplayOptions.SerialNumber)
 
