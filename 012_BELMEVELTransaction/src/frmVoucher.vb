@@ -708,10 +708,10 @@ Public Class frmVoucher
 
     End Function
 
-    ''' <summary>The party's line: the first line with a ledger (the party comes first in every type's entry).</summary>
+    ''' <summary>The party's line: the first line with a ledger other than the sales or purchase ledger that takes the kind's stock items (the party comes first in every type's entry).</summary>
     Private Function GetPartyAllocationObject() As DRADEREL.AccountingAllocation
         For r As Integer = iStartRow To grd.RowCount
-            If GetProperty(r, "LedgerID") IsNot Nothing Then Return GetAccountingAllocationObject(r)
+            If GetProperty(r, "LedgerID") IsNot Nothing AndAlso Not HasPurchaseSalesLedger(CInt(GetProperty(r, "LedgerID")), Kind) Then Return GetAccountingAllocationObject(r)
         Next
         Return Nothing
     End Function
@@ -820,12 +820,12 @@ Public Class frmVoucher
         Return False
     End Function
 
-    ''' <summary>True for a sales ledger (Sales Accounts) in a sales voucher or credit note, or a purchase ledger (Purchase Accounts) in a purchase voucher or debit note: its line takes stock items.</summary>
+    ''' <summary>True for a sales ledger (Sales Accounts) in a sales voucher, credit note, sales order, delivery note, rejections in or quotation, or a purchase ledger (Purchase Accounts) in a purchase voucher, debit note, purchase order, receipt note, rejections out or purchase quotation: its line takes stock items.</summary>
     Private Function HasPurchaseSalesLedger(ByVal LedgerId As Integer, ByVal Abbr As String) As Boolean
         Dim group As String
         Select Case Abbr
-            Case "Sales", "Credit Note" : group = "Sales Accounts"
-            Case "Purchase", "Debit Note" : group = "Purchase Accounts"
+            Case "Sales", "Credit Note", "Sales Order", "Delivery Note", "Rejections In", "Quotation" : group = "Sales Accounts"
+            Case "Purchase", "Debit Note", "Purchase Order", "Receipt Note", "Rejections Out", "Purchase Quotation" : group = "Purchase Accounts"
             Case Else : Return False
         End Select
         Return CInt(New Global.BELMEVEL.DBMisc().ExecuteQueryReturnField("SELECT COUNT(*) FROM LEDGER l INNER JOIN [Group] g ON g.GroupID = l.ParentID WHERE l.ID = @p0 AND (g.Name = @p1 OR g.ParentID IN (SELECT GroupID FROM [Group] WHERE Name = @p1))", LedgerId, group)) > 0
