@@ -58,15 +58,15 @@ Public Class ReminderDate
 
 					ElseIf rdStr(2) = "Month" OrElse rdStr(2) = "Months" Then
 						' AddMonths sets the target, so the day count varies by month. A start of
-						' 15 Jan with "Every 1 Month" gives 14 Feb.
+						' 15 Jan with "Every 1 Month" gives 15 Feb.
 						nt = CDate(row.Item("StartDate").ToString).AddMonths(CDbl(rdStr(1)))
 						Log.Info("Month")
 						i = 0
 						While CDate(row.Item("StartDate").ToString).AddDays(i).Date < nt.Date
 							i += 1
                         End While
-                        Log.Info("New Date: " & CDate(row.Item("StartDate").ToString()).AddDays(i - 1).ToString)
-                        row.Item("StartDate") = CDate(row.Item("StartDate").ToString).AddDays(i - 1)
+                        Log.Info("New Date: " & CDate(row.Item("StartDate").ToString()).AddDays(i).ToString)
+                        row.Item("StartDate") = CDate(row.Item("StartDate").ToString).AddDays(i)
 					End If
 				End If
 			Next

@@ -109,7 +109,7 @@ Public Class frmRecurr
         Dim typeID As Integer = CInt(New DBMisc().ExecuteQueryReturnField("SELECT ISNULL(MIN(VoucherType_Id), 0) FROM VoucherType WHERE TypeOfVoucher = 9"))
         progressBar.Properties.Maximum = v.Count
         For Each row As VoucherRow In v
-            Dim p As New DRADEREL.Payment With {.VoucherTypeID = typeID, .VoucherDate = row.VoucherDate, .Narration = row.Narration}
+            Dim p As New DRADEREL.Payment With {.VoucherTypeID = typeID, .VoucherNumber = Global.BELMEVEL.NumberingVoucher.GetNewVoucherNumber(row.VoucherDate, typeID), .VoucherDate = row.VoucherDate, .Narration = row.Narration}
             p.LIST_ACCOUNTINGALLOCATIONS.Add(New DRADEREL.AccountingAllocation With {.LedgerID = CInt(cmbExpense.EditValue), .LedgerName = cmbExpense.Text, .Amount = row.Amount, .IsDeemedPositive = True})
             p.LIST_ACCOUNTINGALLOCATIONS.Add(New DRADEREL.AccountingAllocation With {.LedgerID = CInt(cmbLedger.EditValue), .LedgerName = cmbLedger.Text, .Amount = row.Amount, .IsDeemedPositive = False})
             p.Save()
@@ -143,7 +143,7 @@ Public Class frmRecurr
 
     ''' <summary>Generates the vouchers of the sample entry over the range and saves them; a missing ledger, amount or range is reported.</summary>
     Private Sub cmdGenerate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGenerate.Click
-        If cmbExpense.EditValue Is Nothing OrElse cmbLedger.EditValue Is Nothing OrElse Not IsNumeric(txtBrAmount.Text) OrElse dtpTo.DateTime < dtpFrom.DateTime Then
+        If cmbExpense.EditValue Is Nothing OrElse cmbLedger.EditValue Is Nothing OrElse Not IsNumeric(txtBrAmount.Text) OrElse dtpTo.DateTime.Date < dtpFrom.DateTime.Date Then
             MessageBox.Show(Me, "Choose the expense and the ledger, the amount and the dates.", Text)
             Exit Sub
         End If
