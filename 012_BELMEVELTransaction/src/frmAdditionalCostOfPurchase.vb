@@ -55,8 +55,7 @@ Public Class frmAdditionalCostOfPurchase
 
     ''' <summary>Shows the number the next voucher of this kind gets.</summary>
     Private Sub ShowNewVoucherNumber()
-        Dim value As Object = New BELMEVEL.DBMisc().ExecuteQueryReturnField("SELECT COUNT(*) FROM Vouchers WHERE VoucherTypesID = @p0", CInt(gVoucherType))
-        Me.txtVoucherNo.Text = CStr(If(value Is Nothing OrElse IsDBNull(value), 0, CInt(value)) + 1)
+        Me.txtVoucherNo.Text = GetNewVoucherNumber(dtPaymentDate.Value, VoucherTypeID)
     End Sub
 
     ''' <summary>Whether the entered voucher passes the form's checks, so it may be saved.</summary>
@@ -406,7 +405,6 @@ Public Class frmAdditionalCostOfPurchase
 
             Me.ShowNewVoucherNumber()
 
-            Me.txtVoucherNo.Text = CStr(iVoucherNo)
             Log.Log("frmVoucherBase : DisplayNewVoucherNumber() : ID :" & iVoucherNo, ELoglevel.LDEBUG)
         Catch ex As Exception
             DAL.ERR_HANDLER.WriteError(ex)

@@ -87,6 +87,7 @@ Public Class PaymentVoucherWindowsTests
         db.Execute("HomeCo", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Freight Inward', 260)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Loading Charges', 260)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Cash Box', 210)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Carrier Ltd', 160)")
         WithMain(Sub(main)
                      Dim f As Form = OtherVoucherWindowsTests.OpenFromGallery(main, "Additional Cost of Purchase")
+                     Dim shown As String = f.Controls.Find("txtVoucherNo", True).Single().Text
                      CType(Field(f, "cboPaymentAccount"), ComboBox).Text = "Cash Box"
                      CType(Field(f, "cboPartyAccount"), ComboBox).Text = "Carrier Ltd"
                      f.Controls.Find("meNarration", True).Single().Text = "Costs of lot 4"
@@ -99,6 +100,9 @@ Public Class PaymentVoucherWindowsTests
                      Assert.Equal(New String() {"Payment Freight Inward 120.00 True", "Payment Loading Charges 30.00 True", "Payment Cash Box 150.00 False"}, AccountingLines("v.Narration = 'Costs of lot 4'"))
                      Dim id As Integer = CInt(db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Narration = 'Costs of lot 4'").Rows(0)(0))
                      Assert.Equal("Carrier Ltd", CStr(db.Query("HomeCo", "SELECT PartyName FROM Vouchers WHERE VouchersID = " & id).Rows(0)(0)))
+                     ' Numbered as the payments are (the type's numbering), as its number box showed.
+                     Assert.NotEqual("0", shown)
+                     Assert.Equal(shown, CStr(db.Query("HomeCo", "SELECT VoucherNumber FROM Vouchers WHERE VouchersID = " & id).Rows(0)(0)))
                      Using reopened As New BELMEVEL.Transaction.frmAdditionalCostOfPurchase("frmAdditionalCostOfPurchase") With {.VouchersID = id}
                          reopened.Show()
                          Assert.Equal("Cash Box", reopened.Controls.Find("cboPaymentAccount", True).Single().Text)
