@@ -11,12 +11,9 @@ Public Class MaintenanceQueryTests
 
     <Fact>
     Public Sub PaymentsOfTheSameUserAmountAndDateArePaired()
+        ' Payments (type 1, of the Payment kind) as the program saves them: who entered them, amount, date; P5 cancelled.
         db.Execute(CompanyDatabase.Name,
-            "INSERT INTO tac_financialTrn (tac_financialTrn_TranNo, tac_financialTrn_createUserId, TAC_FINANCIALTRN_AMOUNTLOCAL, TAC_FINANCIALTRN_TRANDATE, tac_financialTrn_ownerType, tac_financialTrn_isDelete, TAC_FINANCIALTRN_OWNERCLASSID) VALUES ('P1', 7, 500, '2026-12-01', 5, 0, 'IBPay')",
-            "INSERT INTO tac_financialTrn (tac_financialTrn_TranNo, tac_financialTrn_createUserId, TAC_FINANCIALTRN_AMOUNTLOCAL, TAC_FINANCIALTRN_TRANDATE, tac_financialTrn_ownerType, tac_financialTrn_isDelete, TAC_FINANCIALTRN_OWNERCLASSID) VALUES ('P2', 7, 500, '2026-12-01', 5, 0, 'IBPay')",
-            "INSERT INTO tac_financialTrn (tac_financialTrn_TranNo, tac_financialTrn_createUserId, TAC_FINANCIALTRN_AMOUNTLOCAL, TAC_FINANCIALTRN_TRANDATE, tac_financialTrn_ownerType, tac_financialTrn_isDelete, TAC_FINANCIALTRN_OWNERCLASSID) VALUES ('P3', 7, 500, '2026-12-02', 5, 0, 'IBPay')",
-            "INSERT INTO tac_financialTrn (tac_financialTrn_TranNo, tac_financialTrn_createUserId, TAC_FINANCIALTRN_AMOUNTLOCAL, TAC_FINANCIALTRN_TRANDATE, tac_financialTrn_ownerType, tac_financialTrn_isDelete, TAC_FINANCIALTRN_OWNERCLASSID) VALUES ('P4', 8, 500, '2026-12-01', 5, 0, 'IBPay')",
-            "INSERT INTO tac_financialTrn (tac_financialTrn_TranNo, tac_financialTrn_createUserId, TAC_FINANCIALTRN_AMOUNTLOCAL, TAC_FINANCIALTRN_TRANDATE, tac_financialTrn_ownerType, tac_financialTrn_isDelete, TAC_FINANCIALTRN_OWNERCLASSID) VALUES ('P5', 7, 500, '2026-12-01', 5, 1, 'IBPay')")
+            "INSERT INTO Vouchers (VoucherTypesID, VoucherNumber, EnteredBy, Amount, VoucherDate, IsCancelled) VALUES (1, 'P1', '7', 500, '2026-12-01', 0), (1, 'P2', '7', 500, '2026-12-01', 0), (1, 'P3', '7', 500, '2026-12-02', 0), (1, 'P4', '8', 500, '2026-12-01', 0), (1, 'P5', '7', 500, '2026-12-01', 1)")
 
         Dim dt As DataTable = New SearchDuplicatePaymentEntries().FillDataTable()
 
@@ -26,11 +23,10 @@ Public Class MaintenanceQueryTests
 
     <Fact>
     Public Sub VouchersWithLinesLeftUnallocatedAreListed()
+        ' Item lines of vouchers 7, 8 and 9: 7's has no quantity and no batch line, 8's a quantity, 9's a batch line.
         db.Execute(CompanyDatabase.Name,
-            "INSERT INTO tac_itemTrnLine (tac_itemTrnLine_Header5Value, tacifc_XXitemTrnLineAllocations_AllocatedQuantity) VALUES (7, 0)",
-            "INSERT INTO tac_itemTrnLine (tac_itemTrnLine_Header5Value, tacifc_XXitemTrnLineAllocations_AllocatedQuantity) VALUES (8, 5)",
-            "INSERT INTO tac_itemTrnLine (tac_itemTrnLine_Header5Value, tacifc_XXitemTrnLineAllocations_AllocatedQuantity) VALUES (9, 0)",
-            "INSERT INTO tacifc_XXItemTrnLineAllocations (tacifc_XXitemTrnLineAllocations_Header7Value) SELECT tac_itemTrnLine_PrimaryKey FROM tac_itemTrnLine WHERE tac_itemTrnLine_Header5Value = 9")
+            "INSERT INTO InventoryAllocation (VouchersID, LedgerID, ID, Quantity) VALUES (7, 3, 1, 0), (8, 3, 1, 5), (9, 3, 1, 0)",
+            "INSERT INTO BatchAllocations (VouchersID, LedgerID, InventoryID, Quantity) VALUES (9, 3, 1, 0)")
 
         Dim dt As DataTable = New DeleteIncompleteEntries().FillDataTable()
 

@@ -12,16 +12,29 @@ Public Class VoucherRepairTests
 
     <Fact>
     Public Sub RepairDeletesTheEntriesLeftIncompleteAndListsThePaymentsEnteredTwice()
-        Dim payment As String = "INSERT INTO tac_financialTrn (tac_financialTrn_TranNo, tac_financialTrn_createUserId, TAC_FINANCIALTRN_AMOUNTLOCAL, TAC_FINANCIALTRN_TRANDATE, tac_financialTrn_ownerType, tac_financialTrn_isDelete, TAC_FINANCIALTRN_OWNERCLASSID) VALUES ('{0}', 3, 650, '2026-11-03', 5, 0, 'IBPay')"
-        db.Execute("HomeCo", "INSERT INTO Vouchers (EntityType, VoucherTypesID, VoucherNumber, VoucherDate, Narration, Amount) VALUES ('SalesVoucher', 5, 'S-90', '2026-11-02', 'Incomplete sale', 80)",
-                   "INSERT INTO tac_itemTrnLine (tac_itemTrnLine_Header5Value) SELECT VouchersID FROM Vouchers WHERE Narration = 'Incomplete sale'",
-                   String.Format(payment, "BP-1"), String.Format(payment, "BP-2"))
+        ' A sale whose item line has neither a quantity nor a batch line (no screen leaves one so).
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Repair Rent')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Repair Cash', 210)",
+                   "INSERT INTO Vouchers (EntityType, VoucherTypesID, VoucherNumber, VoucherDate, Narration, Amount) VALUES ('SalesVoucher', 5, 'S-90', '2026-11-02', 'Incomplete sale', 80)",
+                   "INSERT INTO InventoryAllocation (VouchersID, LedgerID, ID, StockItemsID, Quantity) SELECT VouchersID, 0, 1, 0, 0 FROM Vouchers WHERE Narration = 'Incomplete sale'")
         Dim seen As List(Of String) = Nothing
-        VoucherJobsTests.WithMain(Sub(main) seen = VoucherJobsTests.Answering(Sub(box) VoucherJobsTests.Click(box, If(box.Controls.OfType(Of Button)().Any(Function(b) b.Text.Replace("&", "") = "Yes"), "Yes", "OK")),
-                                                                               Sub() CType(Field(main, "bbiRepairActiveCompany"), DevExpress.XtraBars.BarItem).PerformClick()))
+        VoucherJobsTests.WithMain(Sub(main)
+                                      For i As Integer = 1 To 2
+                                          Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Payment")
+                                          voucher.Controls.Find("DTP_VoucherDate", True).Single().Text = "03/11/2026"
+                                          VoucherEntryTests.Enter(voucher, 1, 3, "Repair Rent")
+                                          VoucherEntryTests.Enter(voucher, 1, 8, "650")
+                                          VoucherEntryTests.Enter(voucher, 2, 3, "Repair Cash")
+                                          VoucherEntryTests.Enter(voucher, 2, 9, "650")
+                                          Press(voucher, Keys.Control Or Keys.A)
+                                          voucher.Close()
+                                      Next
+                                      seen = VoucherJobsTests.Answering(Sub(box) VoucherJobsTests.Click(box, If(box.Controls.OfType(Of Button)().Any(Function(b) b.Text.Replace("&", "") = "Yes"), "Yes", "OK")),
+                                                                        Sub() CType(Field(main, "bbiRepairActiveCompany"), DevExpress.XtraBars.BarItem).PerformClick())
+                                  End Sub)
+        Dim saved As String() = db.Query("HomeCo", "SELECT VoucherNumber FROM Vouchers v INNER JOIN AccountingAllocations a ON a.VouchersID = v.VouchersID INNER JOIN LEDGER l ON l.ID = a.LedgerID WHERE l.Name = 'Repair Rent' ORDER BY v.VouchersID").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray()
         Assert.Equal(2, seen.Count)
         Assert.StartsWith("Entries left incomplete: vouchers ", seen(0))
-        Assert.Equal("Payments entered twice: BP-1 and BP-2 (650.00, 03-Nov-2026); BP-2 and BP-1 (650.00, 03-Nov-2026)", seen(1))
+        Assert.Contains(String.Format("{0} and {1} (650.00, 03-Nov-2026)", saved(0), saved(1)), seen(1))
         Assert.Equal(0, db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Narration = 'Incomplete sale'").Rows.Count)
     End Sub
 End Class

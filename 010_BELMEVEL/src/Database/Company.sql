@@ -1861,3 +1861,27 @@ FROM NEWSTOCKITEMORDER o LEFT JOIN tblStockItem s ON s.ID = o.StockItemID
 WHERE @AllWIP = 0 OR o.Status = 2
 ORDER BY o.OrderNumber
 GO
+-- i25 (007 DeleteIncompleteEntries and SearchDuplicatePaymentEntries, Tools > Repair Active Company in 010 MDIMain):
+-- the lines and payments the repair looks up are the vouchers the program saves. tac_itemTrnLine: an item line
+-- (InventoryAllocation) of its voucher (Header5Value) with its quantity, rate and MRP; tacifc_XXItemTrnLineAllocations:
+-- the line's batch / godown lines (BatchAllocations, Header7Value its item line), so an entry left incomplete is one
+-- whose item line has neither a quantity nor a batch line; tac_financialTrn: each payment (a voucher of a Payment kind
+-- type, 9) with its number, amount, date and who entered it, owner type 5 and class 'IBPay', cancelled ones deleted.
+DROP TABLE tac_itemTrnLine
+GO
+DROP TABLE tacifc_XXItemTrnLineAllocations
+GO
+DROP TABLE tac_financialTrn
+GO
+CREATE VIEW tac_itemTrnLine AS SELECT i.InventoryAllocationID AS tac_itemTrnLine_PrimaryKey, i.VouchersID AS tac_itemTrnLine_Header5Value, 0 AS tac_itemTrnLine_IsDelete, 0 AS Posted,
+ COALESCE(i.Quantity, 0) AS tacifc_XXitemTrnLineAllocations_AllocatedQuantity, i.MRPRate AS tacifc_XXitemTrnLineAllocations_AllocatedMSRP, COALESCE(i.Rate, 0) AS tacifc_XXitemTrnLineAllocations_AllocatedPrice,
+ COALESCE(i.Quantity, 0) AS tacifc_XXitemTrnLineAllocations_UMQTY, 0 AS tacifc_XXitemTrnLineAllocations_IsDelete
+FROM InventoryAllocation i
+GO
+CREATE VIEW tacifc_XXItemTrnLineAllocations AS SELECT b.BatchAllocationsID AS tacifc_XXitemTrnLineAllocations_PrimaryKey, i.InventoryAllocationID AS tacifc_XXitemTrnLineAllocations_Header7Value, 0 AS tacifc_XXitemTrnLineAllocations_IsDelete
+FROM BatchAllocations b INNER JOIN InventoryAllocation i ON i.VouchersID = b.VouchersID AND i.LedgerID = b.LedgerID AND i.ID = b.InventoryID
+GO
+CREATE VIEW tac_financialTrn AS SELECT v.VouchersID AS tac_financialTrn_PrimaryKey, v.VoucherNumber AS tac_financialTrn_TranNo, COALESCE(v.EnteredBy, '') AS tac_financialTrn_createUserId,
+ v.Amount AS TAC_FINANCIALTRN_AMOUNTLOCAL, v.VoucherDate AS TAC_FINANCIALTRN_TRANDATE, 5 AS tac_financialTrn_ownerType, v.IsCancelled AS tac_financialTrn_isDelete, 'IBPay' AS TAC_FINANCIALTRN_OWNERCLASSID
+FROM Vouchers v INNER JOIN VoucherType t ON t.VoucherType_Id = v.VoucherTypesID WHERE t.TypeOfVoucher = 9
+GO
