@@ -55,7 +55,7 @@ Public Class frmAdditionalCostOfPurchase
 
     ''' <summary>Shows the number the next voucher of this kind gets.</summary>
     Private Sub ShowNewVoucherNumber()
-        Me.txtVoucherNo.Text = GetNewVoucherNumber(dtPaymentDate.Value, VoucherTypeID)
+        Me.txtVoucherNo.Text = GetNewVoucherNumber(StartDateTime, VoucherTypeID)
     End Sub
 
     ''' <summary>Whether the entered voucher passes the form's checks, so it may be saved.</summary>

@@ -88,6 +88,7 @@ Public Class PaymentVoucherWindowsTests
         WithMain(Sub(main)
                      Dim f As Form = OtherVoucherWindowsTests.OpenFromGallery(main, "Additional Cost of Purchase")
                      Dim shown As String = f.Controls.Find("txtVoucherNo", True).Single().Text
+                     Dim expected As String = BELMEVEL.NumberingVoucher.GetNewVoucherNumber(Date.Today, 1)
                      CType(Field(f, "cboPaymentAccount"), ComboBox).Text = "Cash Box"
                      CType(Field(f, "cboPartyAccount"), ComboBox).Text = "Carrier Ltd"
                      f.Controls.Find("meNarration", True).Single().Text = "Costs of lot 4"
@@ -101,7 +102,7 @@ Public Class PaymentVoucherWindowsTests
                      Dim id As Integer = CInt(db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Narration = 'Costs of lot 4'").Rows(0)(0))
                      Assert.Equal("Carrier Ltd", CStr(db.Query("HomeCo", "SELECT PartyName FROM Vouchers WHERE VouchersID = " & id).Rows(0)(0)))
                      ' Numbered as the payments are (the type's numbering), as its number box showed.
-                     Assert.NotEqual("0", shown)
+                     Assert.Equal(expected, shown)
                      Assert.Equal(shown, CStr(db.Query("HomeCo", "SELECT VoucherNumber FROM Vouchers WHERE VouchersID = " & id).Rows(0)(0)))
                      Using reopened As New BELMEVEL.Transaction.frmAdditionalCostOfPurchase("frmAdditionalCostOfPurchase") With {.VouchersID = id}
                          reopened.Show()
