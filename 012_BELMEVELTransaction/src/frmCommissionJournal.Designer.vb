@@ -104,7 +104,7 @@ Partial Class frmCommissionJournal
         Me.lblExpenseLedger.Name = "lblExpenseLedger"
         Me.lblExpenseLedger.Size = New System.Drawing.Size(71, 14)
         Me.lblExpenseLedger.TabIndex = 3
-        Me.lblExpenseLedger.Text = "Agent Name"
+        Me.lblExpenseLedger.Text = "Expense Ledger"
         '
         'grd
         '

@@ -547,7 +547,7 @@ Public Class frmCommissionJournal
         Try
             voucher.Save()
         Catch ex As ApplicationException
-            ShowErrorMsgBox(ex.Message)
+            ShowErrorMsgBox(frmVoucher.ErrorText(ex.Message))
             Exit Sub
         End Try
 
@@ -655,6 +655,8 @@ Public Class frmCommissionJournal
     Private Sub frmCommissionJournal_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         If Not activeGrid Is Nothing Then
             activeGrid.Focus()
+            ' Once, on the first paint: a later paint (under Mono any focus change repaints the form) must not take the focus from the box being filled in.
+            activeGrid = Nothing
         End If
     End Sub
 #End Region

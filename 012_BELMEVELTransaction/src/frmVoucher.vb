@@ -1146,7 +1146,7 @@ Public Class frmVoucher
     Private Sub SetCurBalanceOfLedgerCombo(ByVal ID As Integer)
     End Sub
     ''' <summary>The text of an error the voucher reports by its ErrorCases name (other texts as they are).</summary>
-    Private Shared Function ErrorText(ByVal message As String) As String
+    Friend Shared Function ErrorText(ByVal message As String) As String
         If Not [Enum].IsDefined(GetType(Global.BELMEVEL.ErrorCases), message) Then Return message
         Return New Global.BELMEVEL.BELMEVELException(CType([Enum].Parse(GetType(Global.BELMEVEL.ErrorCases), message), Global.BELMEVEL.ErrorCases)).Message
     End Function

@@ -11,7 +11,7 @@ Public Class frmVouchers
 
     ''' <summary>
     ''' The screen a voucher of the row is entered in, by its kind (EntityType): POS bills, stock,
-    ''' physical stock and manufacturing journals open in their own windows, as do excise payments (by their type), the others here.
+    ''' physical stock, manufacturing and commission journals open in their own windows, as do excise payments (by their type), the others here.
     ''' </summary>
     Public Shared Function ForRow(ByVal dr As DataRow) As Form
         Dim id As Integer = CInt(dr("VouchersID"))
@@ -22,6 +22,7 @@ Public Class frmVouchers
             Case GetType(DRADEREL.StockJournal).Name : Return New frmStockJournal(id)
             Case GetType(DRADEREL.PhysicalStock).Name : Return New frmPhysicalStock(id)
             Case GetType(DRADEREL.ManufacturingJournal).Name : Return New frmManufacturingJournal(id)
+            Case GetType(DRADEREL.CommissionJournal).Name : Return New frmCommissionJournal(id)
         End Select
         Return New frmVouchers(dr)
     End Function
