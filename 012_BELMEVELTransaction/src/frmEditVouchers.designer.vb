@@ -270,6 +270,7 @@ Partial Class frmEditVouchers
         '
         Me.BarSubExport1.Caption = "E&xport"
         Me.BarSubExport1.Id = 4
+        Me.BarSubExport1.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem14), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem15), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem16), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem17), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem18), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem19)})
         Me.BarSubExport1.Name = "BarSubExport1"
         '
         'BarButtonItem14
