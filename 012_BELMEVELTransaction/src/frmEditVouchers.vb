@@ -43,6 +43,8 @@ Public Class frmEditVouchers
         'Customize gridview
         Dim view As DevExpress.XtraGrid.Views.Grid.GridView = CType(Me.grd.MainView, DevExpress.XtraGrid.Views.Grid.GridView)
         CustomizeView(view)
+        ' The kind's class name (EntityType) only chooses the window a row drills into; the type's name is shown.
+        view.Columns("EntityType").Visible = False
 
         'Get Currency Decimal Format 
         Dim field As ColumnInfo
@@ -108,9 +110,9 @@ Public Class frmEditVouchers
 
 
     End Function
-    ''' <summary>The company's vouchers, as the list shows them.</summary>
+    ''' <summary>The company's vouchers, as the list shows them, each with its voucher type's name.</summary>
     Private Function GetDataTable() As DataTable
-        Return New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT * FROM Vouchers")
+        Return New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT COALESCE(t.Name, v.EntityType) AS VoucherType, v.* FROM Vouchers v LEFT JOIN VoucherType t ON t.VoucherType_Id = v.VoucherTypesID")
     End Function
 
     ''' <summary>

@@ -169,7 +169,7 @@ Namespace UI
 
         Public Sub RecentVouchersList()
             Dim rs As New ADODB.Recordset
-            rs.Open("SELECT TOP 10 VoucherDate, VoucherNumber, EntityType, PartyName, Amount FROM Vouchers WHERE IsCancelled = 0 ORDER BY VoucherDate DESC, VouchersID DESC", GetDestinationProvider() & GetDatabase())
+            rs.Open("SELECT TOP 10 v.VoucherDate, v.VoucherNumber, COALESCE(t.Name, v.EntityType) AS VoucherType, v.PartyName, v.Amount FROM Vouchers v LEFT JOIN VoucherType t ON t.VoucherType_Id = v.VoucherTypesID WHERE v.IsCancelled = 0 ORDER BY v.VoucherDate DESC, v.VouchersID DESC", GetDestinationProvider() & GetDatabase())
             If rs.EOF Then
                 FillEmptyRecentVouchersList()
             Else
@@ -198,9 +198,9 @@ Namespace UI
         Private Sub FillRecentVouchersList(ByVal rs As ADODB.Recordset)
             Dim enc = Function(v As Object) System.Net.WebUtility.HtmlEncode(If(IsDBNull(v), "", CStr(v)))
             pageHtml.Append("<h3>Recent Vouchers</h3><table><tr><th>Date</th><th>Voucher</th><th>No.</th><th>Party</th><th>Amount</th></tr>")
-            lblLastEntry.Text = "Last Entry: " & If(IsDBNull(rs.Fields("EntityType").Value), "", CStr(rs.Fields("EntityType").Value)) & " " & If(IsDBNull(rs.Fields("VoucherNumber").Value), "", CStr(rs.Fields("VoucherNumber").Value))
+            lblLastEntry.Text = "Last Entry: " & If(IsDBNull(rs.Fields("VoucherType").Value), "", CStr(rs.Fields("VoucherType").Value)) & " " & If(IsDBNull(rs.Fields("VoucherNumber").Value), "", CStr(rs.Fields("VoucherNumber").Value))
             Do While Not rs.EOF
-                pageHtml.Append("<tr><td>" & If(IsDate(rs.Fields("VoucherDate").Value), Format(CDate(rs.Fields("VoucherDate").Value), "dd-MMM-yyyy"), "") & "</td><td>" & enc(rs.Fields("EntityType").Value) & "</td><td>" & enc(rs.Fields("VoucherNumber").Value) &
+                pageHtml.Append("<tr><td>" & If(IsDate(rs.Fields("VoucherDate").Value), Format(CDate(rs.Fields("VoucherDate").Value), "dd-MMM-yyyy"), "") & "</td><td>" & enc(rs.Fields("VoucherType").Value) & "</td><td>" & enc(rs.Fields("VoucherNumber").Value) &
                                 "</td><td>" & enc(rs.Fields("PartyName").Value) & "</td><td align='right'>" & If(IsNumeric(rs.Fields("Amount").Value), Format(CDec(rs.Fields("Amount").Value), "0.00"), "") & "</td></tr>")
                 rs.MoveNext()
             Loop
