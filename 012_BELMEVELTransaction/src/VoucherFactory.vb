@@ -55,7 +55,7 @@ Friend MustInherit Class BaseVoucherDataProvider
     ''' </summary>
     Protected bIsSingleEntryMode As Boolean
 
-    ''' <summary>Every ledger (a memo's entry lists them all).</summary>
+    ''' <summary>Every ledger (a memo's and a journal's entry list them all).</summary>
     Protected Const LedgerListQuery As String = "SELECT ID, Name FROM LEDGER ORDER BY Name"
 
     ''' <summary>The groups of cash and bank ledgers (a payment's and a receipt's account, a contra's both sides).</summary>

@@ -25,13 +25,13 @@ Friend Class VoucherJournal
     End Sub
 
     Private Function GetQueryForFirstCrLedgerCombo(ByVal CurrencyID As Integer) As DataTable
-        Return GetLedgers(True, CashBankGroups)
+        Return GetDataTable(LedgerListQuery)
     End Function
     ''' <summary>
     ''' CurrencyID is Object here but Integer in the Cr lookup; an Integer passed in is boxed.
     ''' </summary>
     Private Function GetQueryForFirstDrLedgerCombo(ByVal CurrencyID As Object) As DataTable
-        Return GetLedgers(True, CashBankGroups)
+        Return GetDataTable(LedgerListQuery)
     End Function
     ''' <summary>
     ''' Omitted iRow and CurrencyID arrive as 0, identical to passing 0.

@@ -661,16 +661,16 @@ Partial Public Class frmStockJournal
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         Select Case keyData
-            ' Tab always reports handled, so it never reaches the base handler. Only when
-            ' ActiveGrid is "grdItem" does it move grd1 to column 0 of the next row. Other keys
-            ' return False without calling the base handler.
+            ' Tab reports handled only when ActiveGrid is "grdItem", moving grd1 to column 0 of
+            ' the next row; otherwise it goes on to the grid being edited. Other keys return False
+            ' without calling the base handler.
             Case Keys.Tab
                 If Me.ActiveGrid = "grdItem" Then
 
                     Me.grd1.SetActiveCell(0, grd1.ActiveRowIndex + 1)
 
+                    Return True
                 End If
-                Return True
 
         End Select
     End Function

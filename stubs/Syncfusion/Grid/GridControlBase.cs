@@ -51,7 +51,8 @@ namespace Syncfusion.Windows.Forms.Grid
             BackColor = SystemColors.Window;
             model = new GridControlModel();
             model.CurrentCell.Grid = this;
-            model.Changed += delegate { UpdateScrollBars(); Invalidate(); };
+            // A cell being edited whose row or column is taken away (RowCount/ColCount lowered) loses its editor unsaved.
+            model.Changed += delegate { if (editing && (CurrentCell.RowIndex > RowCount || CurrentCell.ColIndex > ColCount)) EndEdit(false); UpdateScrollBars(); Invalidate(); };
             editBox = new GridEditBox(this);
             TextRenderer = new GridTextBoxCellRenderer(this, new GridTextBoxCellModel(model));
             CellRenderers = new Dictionary<string, GridCellRendererBase>(StringComparer.OrdinalIgnoreCase);
