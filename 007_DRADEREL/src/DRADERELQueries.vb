@@ -36,7 +36,7 @@ Public Module DRADERELQueries
     Public Const STOCKLINE As String = "INSERT INTO InventoryAllocation (VouchersID, LedgerID, ID, StockItemsID, Quantity, Rate, Amount, IsDeemedPositive) VALUES (@p0, 0, @p1, @p2, @p3, @p4, @p5, @p6)"
 
     ''' <summary>@p0 LedgerID, @p1 VouchersID, @p2 ID, @p3 ReferenceID, @p4 Amount, @p5 batch lines, @p6 accounting lines, @p7 VAT classification, @p8 ReferenceAllocation, @p9 AdditionalCost, @p10 StockItemsID, @p11 Quantity, @p12 Rate.</summary>
-    Public Const INVENTORYALLOC As String = "INSERT INTO InventoryAllocation (LedgerID, VouchersID, ID, ReferenceID, Amount, BatchAllocationsCount, AccountingAllocationsCount, VatClassification, ReferenceAllocation, AdditionalCost, StockItemsID, Quantity, Rate) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12)"
+    Public Const INVENTORYALLOC As String = "INSERT INTO InventoryAllocation (LedgerID, VouchersID, ID, ReferenceID, Amount, BatchAllocationsCount, AccountingAllocationsCount, VatClassification, ReferenceAllocation, AdditionalCost, StockItemsID, Quantity, Rate, Discount) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12, @p13)"
 
     ''' <summary>@p0 VouchersID, @p1 LedgerID (the entry's ledger), @p2 InventoryID (the item line's ID), @p3 batch, @p4 godown, @p5 Quantity, @p6 Rate, @p7 Amount.</summary>
     Public Const BATCHALLOC As String = "INSERT INTO BatchAllocations (VouchersID, LedgerID, InventoryID, BatchName, GodownName, Quantity, Rate, Amount) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7)"

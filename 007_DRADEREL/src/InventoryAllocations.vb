@@ -73,7 +73,7 @@ Public Class InventoryAllocations
     Friend Function GetSQLString() As SqlBatch
         Dim sqlString As New SqlBatch
         For Each invAlloc As InventoryAllocation In Items
-            sqlString += SqlBatch.Format(DRADERELQueries.INVENTORYALLOC, invAlloc.LedgerID, invAlloc.VouchersID, invAlloc.ID, invAlloc.ReferenceID, invAlloc.Amount, invAlloc.BatchAllocations.Count, invAlloc.AccountingAllocations.Count, invAlloc.VatClassification, invAlloc.ReferenceAllocation, invAlloc.AdditionalCost, invAlloc.StockItemID, invAlloc.Quantity, invAlloc.Rate) + Environment.NewLine
+            sqlString += SqlBatch.Format(DRADERELQueries.INVENTORYALLOC, invAlloc.LedgerID, invAlloc.VouchersID, invAlloc.ID, invAlloc.ReferenceID, invAlloc.Amount, invAlloc.BatchAllocations.Count, invAlloc.AccountingAllocations.Count, invAlloc.VatClassification, invAlloc.ReferenceAllocation, invAlloc.AdditionalCost, invAlloc.StockItemID, invAlloc.Quantity, invAlloc.Rate, invAlloc.Discount) + Environment.NewLine
             sqlString += CType(invAlloc.List_BatchAllocations, BatchAllocations).GetSQLString(invAlloc.VouchersID, invAlloc.LedgerID, invAlloc.ID)
         Next
         Return sqlString

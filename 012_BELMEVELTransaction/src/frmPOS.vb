@@ -701,6 +701,7 @@ Partial Public Class frmPOS
                     grd.SetText(row, eCol.ActualQty, IA.Quantity.ToString("0.##"))
                     grd.SetText(row, eCol.BilledQty, IA.Quantity.ToString("0.##"))
                     grd.SetText(row, eCol.Rate, IA.Rate.ToString("0.00"))
+                    If IA.Discount <> 0 Then grd.SetText(row, eCol.Discount, IA.Discount.ToString("0.##"))
                     grd.SetText(row, eCol.Amount, IA.Amount.ToString("0.00"))
                     grd.RowCount += 1
                 Next

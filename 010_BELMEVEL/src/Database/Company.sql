@@ -1861,3 +1861,7 @@ FROM NEWSTOCKITEMORDER o LEFT JOIN tblStockItem s ON s.ID = o.StockItemID
 WHERE @AllWIP = 0 OR o.Status = 2
 ORDER BY o.OrderNumber
 GO
+-- i25: a stock line's discount % (007 InventoryAllocations.GetSQLString writes it, AccountingAllocation.LoadAllocations
+-- reads it back; 012 frmPOS shows it again on a reopened bill).
+ALTER TABLE InventoryAllocation ADD Discount decimal(18,4) NULL
+GO
