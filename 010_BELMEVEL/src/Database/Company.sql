@@ -1892,6 +1892,7 @@ GO
 CREATE VIEW tac_financialTrn AS SELECT v.VouchersID AS tac_financialTrn_PrimaryKey, v.VoucherNumber AS tac_financialTrn_TranNo, COALESCE(v.EnteredBy, '') AS tac_financialTrn_createUserId,
  v.Amount AS TAC_FINANCIALTRN_AMOUNTLOCAL, v.VoucherDate AS TAC_FINANCIALTRN_TRANDATE, 5 AS tac_financialTrn_ownerType, v.IsCancelled AS tac_financialTrn_isDelete, 'IBPay' AS TAC_FINANCIALTRN_OWNERCLASSID
 FROM Vouchers v INNER JOIN VoucherType t ON t.VoucherType_Id = v.VoucherTypesID WHERE t.TypeOfVoucher = 9
+GO
 -- i25: a stock line's discount % (007 InventoryAllocations.GetSQLString writes it, AccountingAllocation.LoadAllocations
 -- reads it back; 012 frmPOS shows it again on a reopened bill).
 ALTER TABLE InventoryAllocation ADD Discount decimal(18,4) NULL
