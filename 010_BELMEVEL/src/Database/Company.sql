@@ -1869,6 +1869,7 @@ GO
 -- payment advice of the month's pay sheet).
 INSERT INTO tblRightsMenus (fldID, fldText, fldFeature, fldEvent, fldParentMenu) VALUES
 ('{3d5603c2-02d6-4b71-b8e5-0c5dc0e7f056}', 'Payment Advice', '', 'frmPayrollFeatures', 'mnuPayroll')
+GO
 -- i25 (007 DeleteIncompleteEntries and SearchDuplicatePaymentEntries, Tools > Repair Active Company in 010 MDIMain):
 -- the lines and payments the repair looks up are the vouchers the program saves. tac_itemTrnLine: an item line
 -- (InventoryAllocation) of its voucher (Header5Value) with its quantity, rate and MRP; tacifc_XXItemTrnLineAllocations:
