@@ -36,7 +36,13 @@ Public Class frmSyncLocalData
         ' closed.
         frm.Show()
         frm.Refresh()
-        Task.Run(True)
+        Try
+            Task.Run(True)
+        Catch ex As Exception
+            frm.Close()
+            MessageBox.Show("Selected folder does not contain data.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End Try
         frm.Close()
 
         CloseAllOpenedCompanies()

@@ -34,6 +34,28 @@ Public Class DataSyncTests
     End Sub
 
     <Fact>
+    Public Sub SynchronizeWithNoSourceClosesTheProgressWindowAndSaysSo()
+        GlobalProperties.Instance.SourceDBsFolderPath = Nothing
+        GlobalProperties.Instance.DestinationDBsFolderPath = NewFolder()
+        Dim form As New frmSyncLocalData
+        Dim shown As String = Nothing
+        Dim t As New Windows.Forms.Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim box As Windows.Forms.Form = Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().LastOrDefault(Function(f) f.Modal)
+                               If box Is Nothing Then Return
+                               shown = CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box))
+                               box.Close()
+                           End Sub
+        t.Start()
+
+        form.GetType().GetMethod("btnSynchronize_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, New Object() {Nothing, EventArgs.Empty})
+        t.Dispose()
+
+        Assert.Equal("Selected folder does not contain data.", shown)
+        Assert.False(Windows.Forms.Application.OpenForms.OfType(Of frmProgressStatus)().Any())
+    End Sub
+
+    <Fact>
     Public Sub SyncCopiesOnlyChangedFiles()
         Dim source As String = NewFolder(), destination As String = NewFolder()
         File.WriteAllText(Path.Combine(source, "A.DB"), "a")
