@@ -14,6 +14,10 @@ Imports System.ServiceProcess
         ' (/mydir=...); Mono keeps the leading "/" in the key, hence the trim. InstallUtil on
         ' Windows sets its own Context over this one.
         Context = New InstallContext(Nothing, Array.ConvertAll(Environment.GetCommandLineArgs(), Function(a) a.TrimStart("/"c, "-"c)))
+        ' Mono's InstallContext lowercases the values as well; mydir is a path, so it keeps its case.
+        For Each a As String In Environment.GetCommandLineArgs()
+            If a.TrimStart("/"c, "-"c).StartsWith("mydir=", StringComparison.OrdinalIgnoreCase) Then Context.Parameters("mydir") = a.Substring(a.IndexOf("="c) + 1)
+        Next
     End Sub 'New
     Private Sub ShowMessage(ByVal ex As Exception)
     End Sub

@@ -28,6 +28,9 @@ Public Class MyInstallerTests
     <Fact>
     Public Sub InstallUtilUninstallDeletesTheListAndLogFilesInMyDir()
         Dim dir = NewFolder("list.mru", "log_1.txt", "LOG_2.TXT", "belmevel-log.txt", "company.dat", "mylog_3.txt")
+        ' A folder with capitals in its path, as a user's folder has.
+        Directory.Move(dir, dir.Replace("cleanup-", "CleanUp-"))
+        dir = dir.Replace("cleanup-", "CleanUp-")
         Dim dll = GetType(CleanUpCustomAction.MyInstaller).Assembly.Location
         Dim psi As New ProcessStartInfo("mono", "/usr/lib/mono/4.5/installutil.exe /uninstall """ & dll & """ ""/mydir=" & dir & "/""")
         psi.UseShellExecute = False
