@@ -33,7 +33,8 @@ Public Class frmRestoreData
         ' GetChanges returns only rows edited in the grid since loading, such as a ticked
         ' Export box. Untouched rows are not passed on.
         dt = DirectCast(grd.DataSource, DataSet).Tables(0).GetChanges()
-        restore.Restore(dt)
+        ' Nothing ticked: nothing to restore.
+        If dt IsNot Nothing Then restore.Restore(dt)
 
         frmRestoreData_Load(Nothing, Nothing)
 

@@ -225,7 +225,8 @@ Imports System.IO
 	End Function
 
 	''' <summary>
-	''' For each kept record: insert it back into its table with its own key, and mark it restored.
+	''' For each kept record: insert it back into its table with its own key, and mark it restored;
+	''' then the window leaves the restore list (TRestoreMaster).
 	''' </summary>
 	Public Function RestoreCommands(ByVal rows As DataRow()) As BELMEVEL.General.Command() Implements IBaseEntity.RestoreCommands
 		Dim commands As New List(Of BELMEVEL.General.Command)
@@ -235,6 +236,10 @@ Imports System.IO
 			restored.Parameters.Add("@ID", kept("ID"))
 			commands.Add(restored)
 		Next
+		' Every kept record is back: the window is no longer listed for restore.
+		Dim listed As New BELMEVEL.General.Command("DELETE FROM TRestoreMaster WHERE WindowID = @WindowID")
+		listed.Parameters.Add("@WindowID", DeletedDataWindowID)
+		commands.Add(listed)
 		Return commands.ToArray()
 	End Function
 

@@ -4,7 +4,8 @@
 // values and row count; a column header's right-click menu (ShowGridMenu) sorts, groups and opens
 // the column chooser. Master-detail rows are not shown: those calls keep their state only. It
 // forwards the grid's cell formatting, row painting, editing and validating as the view's
-// events, and applies Editable, AllowColumnResizing and AllowColumnMoving to the grid.
+// events, and applies Editable, AllowColumnResizing and AllowColumnMoving to the grid; a ticked
+// check box is posted to its row at once.
 using System;
 using System.Collections.Generic;
 using System.ComponentModel;
@@ -120,6 +121,13 @@ namespace DevExpress.XtraGrid.Views.Grid
                 List<string> parts = new List<string>();
                 foreach (GridColumn c in g) parts.Add((string.IsNullOrEmpty(c.Caption) ? c.FieldName : c.Caption) + ": " + Convert.ToString(GetRowCellValue(e.RowIndex, c)));
                 e.Graphics.DrawString(string.Join(", ", parts) + " (" + n + (n == 1 ? " item)" : " items)"), grid.Font, SystemBrushes.ControlText, band.X + 4, band.Y + 3);
+            };
+            // A check box's click is posted to its row at once, as the grid's check editor does.
+            grid.CellValueChanged += delegate (object s, DataGridViewCellEventArgs e)
+            {
+                if (grid.MainView != this || e.RowIndex < 0 || e.ColumnIndex < 0 || !(grid.Rows[e.RowIndex].Cells[e.ColumnIndex] is DataGridViewCheckBoxCell)) return;
+                DataRowView drv = grid.Rows[e.RowIndex].DataBoundItem as DataRowView;
+                if (drv != null) drv.EndEdit();
             };
             grid.CellValidating += delegate (object s, DataGridViewCellValidatingEventArgs e)
             {
