@@ -206,7 +206,8 @@ Public Class ImportBridge
     Private Sub PriceLevel()
         StoreNames("//PRICELEVEL", "tblPriceLevel", "ID", "Name")
     End Sub
-    ''' <summary>Ledgers under their PARENT group (a group not yet stored is added at the top), with their OPENINGBALANCE.</summary>
+    ''' <summary>Ledgers under their PARENT group (a group not yet stored is added at the top), with their OPENINGBALANCE
+    ''' (Tally writes a debit as negative; the ledger's opening balance is positive for Dr).</summary>
     Private Sub Ledgers()
         Dim rsGroup As ADODB.Recordset = OpenMaster("[Group]", "GroupID", "Name", pGroups)
         rsLedger = OpenMaster("LEDGER", "ID", "Name", pLedgers)
@@ -216,7 +217,7 @@ Public Class ImportBridge
             If name = "" Then Continue While
             Dim parent As String = ChildText(mainIterForMaster.Current, "PARENT")
             Dim parentId As Integer = If(IsPrimary(parent), 0, AddMaster(rsGroup, pGroups, "GroupID", "Name", parent, "ParentID", 0, "PrimaryGroup", True))
-            AddMaster(rsLedger, pLedgers, "ID", "Name", name, "ParentID", parentId, "OpeningBalance", CDec(Val(ChildText(mainIterForMaster.Current, "OPENINGBALANCE"))))
+            AddMaster(rsLedger, pLedgers, "ID", "Name", name, "ParentID", parentId, "OpeningBalance", -CDec(Val(ChildText(mainIterForMaster.Current, "OPENINGBALANCE"))))
         End While
         rsLedger.Close()
         rsGroup.Close()

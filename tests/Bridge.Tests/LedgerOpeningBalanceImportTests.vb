@@ -2,7 +2,7 @@ Imports System.IO
 Imports BELMEVEL.Bridge
 Imports Xunit
 
-''' <summary>O2: a Tally ledger's OPENINGBALANCE arrives as the ledger's opening balance.</summary>
+''' <summary>O2: a Tally ledger's OPENINGBALANCE arrives as the ledger's opening balance (Dr positive).</summary>
 Public Class LedgerOpeningBalanceImportTests
     Implements IClassFixture(Of CompanyDatabase)
 
@@ -24,6 +24,7 @@ Public Class LedgerOpeningBalanceImportTests
             File.Delete(xmlFile)
         End Try
 
-        Assert.Equal(-500D, CDec(mDb.Query("SELECT OpeningBalance FROM LEDGER WHERE Name = 'Nova Mart'").Rows(0)(0)))
+        ' Tally's -500 is a debit balance: 500 Dr on the ledger screen.
+        Assert.Equal(500D, CDec(mDb.Query("SELECT OpeningBalance FROM LEDGER WHERE Name = 'Nova Mart'").Rows(0)(0)))
     End Sub
 End Class
