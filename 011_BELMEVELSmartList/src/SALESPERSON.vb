@@ -27,7 +27,7 @@ Public Class SalesPerson
         Dim param1 As QueryParameter
         Dim param As QueryParameter
 
-        strSQL = "Select Stock_Item_Name,Date,Ledger_Name,Quantity_Billed,Last_Rate "
+        strSQL = "Select Stock_Item_Name,Date,Ledger_Name,Quantity_Billed,Last_Rate From vw_BELMEVEL_SalesReportWithCommission Where 1=1"
 
 
         ' Date bounds are optional; an empty _FromDate or _ToDate adds nothing for that side.

@@ -574,7 +574,11 @@ Imports System.IO
 		Me.Controls.Add(pivot)
 		pivot.BringToFront()
 		grd.Visible = False
-		report.LayoutData(pivot, CStr(report.GetViewsList()(0)))
+		' A report without views (GetViewsList Nothing) is laid out with none; its data is loaded
+		' before the layout (Attributes lays out what GetData loaded).
+		Dim view As String = If(report.GetViewsList() Is Nothing, Nothing, CStr(report.GetViewsList()(0)))
+		report.GetData(view)
+		report.LayoutData(pivot, view)
 		SharedSmartListFunctions.PivotGrid = pivot
 		BELMEVEL.GlobalFunctions.CenterControl(Me, e.Item.Caption)
 	End Sub

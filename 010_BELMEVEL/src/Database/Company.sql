@@ -1272,13 +1272,13 @@ ALTER TABLE LEDGER ADD Symbol nvarchar(50) NULL, [Name Of Ledger] nvarchar(255) 
 GO
 CREATE VIEW Voucher AS SELECT v.VouchersID AS ID, t.Name AS Voucher, v.VoucherTypesID AS VchType, v.Amount, v.Narration AS [Narration 1], CAST(NULL AS nvarchar(255)) AS [Narration 2], CAST(NULL AS nvarchar(50)) AS [Source Voucher No], CAST(NULL AS nvarchar(50)) AS [Master Voucher No], v.VoucherDate AS [Month/Day(English)], v.VoucherDate AS [Day/Month(English)], v.VoucherDate AS [MonthDay(C,AD)] FROM Vouchers v LEFT JOIN VoucherTypes t ON t.VoucherTypesID = v.VoucherTypesID
 GO
-CREATE VIEW Transactions AS SELECT a.AccountingAllocationsID AS ID, a.VouchersID AS VID, a.VouchersID AS [Voucher ID], a.VouchersID AS [Invoice ID], CAST(NULL AS int) AS [Manufacturing Order ID], l.GroupName AS [Group], v.VoucherNumber AS [Voucher No], v.VoucherDate AS [Date], l.Name AS Ledger, a.Amount, v.Narration AS [Narration 1], CAST(NULL AS nvarchar(255)) AS [Narration 2], CAST(NULL AS nvarchar(255)) AS [Item Name], CAST(NULL AS decimal(18,4)) AS Quantity, CAST(NULL AS decimal(18,4)) AS Alt_Qty, CAST(NULL AS decimal(18,4)) AS [Rate per Unit], CAST(NULL AS decimal(18,4)) AS Conversion, CAST(NULL AS decimal(18,4)) AS Alt_Rate, CAST(NULL AS decimal(18,4)) AS [Item Amount], CAST(NULL AS nvarchar(50)) AS [Unit of Measure], CAST(NULL AS nvarchar(255)) AS Godown, CAST(NULL AS nvarchar(255)) AS [Cost Centre], CAST(NULL AS nvarchar(255)) AS [Cost Category], CAST(NULL AS nvarchar(255)) AS Project, CAST(NULL AS nvarchar(255)) AS [Bank Account], CAST(NULL AS nvarchar(255)) AS Budget, CAST(NULL AS nvarchar(50)) AS Currency, CAST(NULL AS decimal(18,6)) AS [Currency Exchange Rate], CAST(NULL AS nvarchar(50)) AS [Order No], CAST(NULL AS nvarchar(50)) AS Entity, CAST(NULL AS nvarchar(50)) AS Shift, CAST(NULL AS nvarchar(50)) AS Department, CAST(NULL AS datetime) AS DueDate, CAST(NULL AS nvarchar(255)) AS Salesperson, CAST(NULL AS nvarchar(50)) AS Area, CAST(NULL AS decimal(18,4)) AS [CF Number 1], CAST(NULL AS decimal(18,4)) AS [CF Number 2], CAST(NULL AS nvarchar(255)) AS [CF Text 1], CAST(NULL AS nvarchar(255)) AS [CF Text 2], CAST(NULL AS datetime) AS [CF Date], CAST(NULL AS datetime) AS [CF Time], v.Reference AS [Reference No], CAST(NULL AS decimal(18,4)) AS [Rate Per Alt Unit], CAST(NULL AS decimal(18,4)) AS [Alt Rate per Unit], CAST(NULL AS decimal(18,4)) AS Debit_FCY, CAST(NULL AS decimal(18,4)) AS Credit_FCY, CAST(NULL AS decimal(18,4)) AS [Discount FCY], CAST(NULL AS decimal(18,4)) AS Extras_Fcy, CAST(NULL AS nvarchar(1000)) AS [List of Serial Numbers] FROM AccountingAllocations a LEFT JOIN Vouchers v ON v.VouchersID = a.VouchersID LEFT JOIN LEDGER l ON l.ID = a.LedgerID
+CREATE VIEW Transactions AS SELECT a.AccountingAllocationsID AS ID, a.VouchersID AS VID, a.VouchersID AS [Voucher ID], a.VouchersID AS [Invoice ID], CAST(NULL AS int) AS [Manufacturing Order ID], g.Name AS [Group], v.VoucherNumber AS [Voucher No], v.VoucherDate AS [Date], l.Name AS Ledger, COALESCE(i.Amount, a.Amount) AS Amount, v.Narration AS [Narration 1], CAST(NULL AS nvarchar(255)) AS [Narration 2], si.Name AS [Item Name], i.Quantity, CAST(NULL AS decimal(18,4)) AS Alt_Qty, i.Rate AS [Rate per Unit], CAST(NULL AS decimal(18,4)) AS Conversion, CAST(NULL AS decimal(18,4)) AS Alt_Rate, i.Amount AS [Item Amount], u.sSymbol AS [Unit of Measure], CAST(NULL AS nvarchar(255)) AS Godown, CAST(NULL AS nvarchar(255)) AS [Cost Centre], CAST(NULL AS nvarchar(255)) AS [Cost Category], CAST(NULL AS nvarchar(255)) AS Project, CAST(NULL AS nvarchar(255)) AS [Bank Account], CAST(NULL AS nvarchar(255)) AS Budget, CAST(NULL AS nvarchar(50)) AS Currency, CAST(NULL AS decimal(18,6)) AS [Currency Exchange Rate], CAST(NULL AS nvarchar(50)) AS [Order No], CAST(NULL AS nvarchar(50)) AS Entity, CAST(NULL AS nvarchar(50)) AS Shift, CAST(NULL AS nvarchar(50)) AS Department, CAST(NULL AS datetime) AS DueDate, CAST(NULL AS nvarchar(255)) AS Salesperson, CAST(NULL AS nvarchar(50)) AS Area, CAST(NULL AS decimal(18,4)) AS [CF Number 1], CAST(NULL AS decimal(18,4)) AS [CF Number 2], CAST(NULL AS nvarchar(255)) AS [CF Text 1], CAST(NULL AS nvarchar(255)) AS [CF Text 2], CAST(NULL AS datetime) AS [CF Date], CAST(NULL AS datetime) AS [CF Time], v.Reference AS [Reference No], CAST(NULL AS decimal(18,4)) AS [Rate Per Alt Unit], CAST(NULL AS decimal(18,4)) AS [Alt Rate per Unit], CAST(NULL AS decimal(18,4)) AS Debit_FCY, CAST(NULL AS decimal(18,4)) AS Credit_FCY, CAST(NULL AS decimal(18,4)) AS [Discount FCY], CAST(NULL AS decimal(18,4)) AS Extras_Fcy, CAST(NULL AS nvarchar(1000)) AS [List of Serial Numbers] FROM AccountingAllocations a LEFT JOIN Vouchers v ON v.VouchersID = a.VouchersID LEFT JOIN LEDGER l ON l.ID = a.LedgerID LEFT JOIN [Group] g ON g.GroupID = l.ParentID LEFT JOIN InventoryAllocation i ON i.VouchersID = a.VouchersID AND i.LedgerID = a.LedgerID LEFT JOIN tblStockItem si ON si.ID = i.StockItemsID LEFT JOIN tblUnitOfMeasurements u ON u.iUnitOfMeasureID = si.UnitID
 GO
 CREATE VIEW [Invoice Table] AS SELECT VouchersID AS ID, PartyLedgerID AS CustomerID, CAST(NULL AS nvarchar(1000)) AS BillTo, CAST(NULL AS nvarchar(1000)) AS ShipTo, PartyName AS [Customer Name], CAST(NULL AS nvarchar(1000)) AS [Customer Address], CAST(NULL AS nvarchar(100)) AS [Customer State/Province], CAST(NULL AS nvarchar(50)) AS [Customer TIN] FROM Vouchers
 GO
 CREATE VIEW Purc_Br_Table AS SELECT VouchersID AS VID, PartyName AS [Supplier Name], CAST(NULL AS nvarchar(1000)) AS [Supplier Address], CAST(NULL AS nvarchar(100)) AS [Supplier State/Province], CAST(NULL AS nvarchar(50)) AS [Supplier TIN], CAST(NULL AS nvarchar(50)) AS Purc_Br_Form FROM Vouchers
 GO
-CREATE VIEW [Item Tax Table] AS SELECT AccountingAllocationsID AS TID, CAST(NULL AS int) AS Section FROM AccountingAllocations
+CREATE VIEW [Item Tax Table] AS SELECT a.AccountingAllocationsID AS TID, CASE WHEN t.TypeOfVoucher = 20 THEN 1 END AS Section FROM AccountingAllocations a LEFT JOIN Vouchers v ON v.VouchersID = a.VouchersID LEFT JOIN VoucherType t ON t.VoucherType_Id = v.VoucherTypesID
 GO
 CREATE VIEW Voucher_Bank_Table AS SELECT VouchersID AS TID, CAST(NULL AS nvarchar(255)) AS [Bank Name], CAST(NULL AS nvarchar(50)) AS [Branch Code], CAST(NULL AS nvarchar(50)) AS [Exchange Code], ChequeNumber AS [Cheque No], CAST(NULL AS datetime) AS [Instrument Date], CAST(NULL AS nvarchar(50)) AS [Currency], CAST(NULL AS nvarchar(50)) AS TT, CAST(NULL AS decimal(18,4)) AS Charges, CAST(NULL AS decimal(18,6)) AS [Exchange Rate] FROM Vouchers
 GO
@@ -1860,4 +1860,58 @@ SELECT o.OrderNumber, o.VouchersDate, s.Name AS StockItemName, o.Quantity,
 FROM NEWSTOCKITEMORDER o LEFT JOIN tblStockItem s ON s.ID = o.StockItemID
 WHERE @AllWIP = 0 OR o.Status = 2
 ORDER BY o.OrderNumber
+GO
+
+-- i28 (011 smart lists: the Transactions view above gives each stock line of a ledger line (Item Name,
+-- Quantity, Rate per Unit, Item Amount, Unit of Measure; Amount is then the item's) and the ledger's
+-- group; [Item Tax Table].Section is 1 on the lines of a sales voucher (kind 20), which "Today's Sales
+-- Transactions" reads). The smart lists' pivots (011 LedgerBalances, StockSummaryPivotReport,
+-- StockSummaryUnitsPivotReport, AgentCommission, SALESPERSON, Attributes, PurchaseOrderAnalysisPivot,
+-- SALESORDER, SALESORDERANALYSISPIVOT, SALESPAYMENT) read these views, under the column names they
+-- select, over the ledgers, the vouchers' lines (AccountingAllocations) and their stock lines
+-- (StockVoucherLines: live vouchers only). A balance is positive for Dr (the opening balance and the
+-- debit lines, less the credit lines); the currency is the ledger's, else the company's.
+CREATE VIEW vw_BELMEVEL_LedgerBalances AS SELECT g.Name AS [Group], l.Name AS Ledger_Name, COALESCE(NULLIF(l.Currency, ''), (SELECT MAX(CurrencySymbol) FROM CompanyFeatures)) AS CCY,
+ COALESCE(l.OpeningBalance, 0) + COALESCE((SELECT SUM(CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END) FROM AccountingAllocations a JOIN Vouchers v ON v.VouchersID = a.VouchersID WHERE a.LedgerID = l.ID AND v.IsCancelled = 0 AND v.IsOptional = 0), 0) AS [CCY Balance],
+ COALESCE(l.OpeningBalance, 0) + COALESCE((SELECT SUM(CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END) FROM AccountingAllocations a JOIN Vouchers v ON v.VouchersID = a.VouchersID WHERE a.LedgerID = l.ID AND v.IsCancelled = 0 AND v.IsOptional = 0), 0) AS Balance
+FROM LEDGER l LEFT JOIN [Group] g ON g.GroupID = l.ParentID
+GO
+-- The stock lines that move stock (Direction not 0), with the item's stock group and the voucher's party.
+CREATE VIEW vw_BELMEVEL_StockSummaryPivot AS SELECT s.ItemName AS Stock_Item_Name, sg.Name AS Stock_Group_Name, s.VoucherTypeName AS Voucher_Type, s.VoucherDate AS [Date], s.Quantity AS Quantity_Billed, s.VoucherNumber AS Form_No, s.Amount, v.Reference AS Bill_No, COALESCE(l.Name, s.PartyName) AS Ledger_Name, s.Rate
+FROM StockVoucherLines s JOIN Vouchers v ON v.VouchersID = s.VouchersID LEFT JOIN tblStockItem si ON si.ID = s.StockItemsID LEFT JOIN StockGroup sg ON sg.StockGroupID = si.Parentgroupid LEFT JOIN LEDGER l ON l.ID = s.PartyLedgerID WHERE s.Direction <> 0
+GO
+-- The same under the entity names StockSummaryUnitsPivotReport joins (a GUID is the row's ID).
+CREATE VIEW ENT_Voucher AS SELECT v.VouchersID AS Voucher_GUID, v.PartyLedgerID AS Ledger_GUID, t.Name AS Voucher_Type, v.VoucherDate AS [Date], v.VoucherNumber AS Voucher_No, v.Reference AS Bill_No, v.IsCancelled AS Is_Cancelled FROM Vouchers v LEFT JOIN VoucherType t ON t.VoucherType_Id = v.VoucherTypesID WHERE v.IsOptional = 0
+GO
+CREATE VIEW ENT_VoucherItem AS SELECT VouchersID AS Voucher_GUID, StockItemsID AS Stock_Item_GUID, Quantity AS Quantity_Billed, Amount FROM StockVoucherLines WHERE Direction <> 0
+GO
+CREATE VIEW ENT_Ledger AS SELECT ID AS Ledger_GUID, Name AS Ledger_Name FROM LEDGER
+GO
+CREATE VIEW ENT_StockItem AS SELECT ID AS Stock_Item_GUID, Name AS Stock_Item_Name, Parentgroupid AS Stock_Group_Id FROM tblStockItem
+GO
+CREATE VIEW ENT_StockGroup AS SELECT StockGroupID AS Stock_Group_GUID, Name AS Stock_Group_Name FROM StockGroup
+GO
+-- The item lines of sales invoices ('Invoice', kind 20) and delivery notes (kind 4) with the agent earning
+-- commission on the voucher (Vouchers.AgentID, a ledger); no discount is kept; Last_Rate is the line's rate.
+CREATE VIEW vw_BELMEVEL_SalesReportWithCommission AS SELECT s.VoucherDate AS [Date], s.VoucherNumber AS Voucher_No, COALESCE(l.Name, s.PartyName) AS Ledger_Name, ag.Name AS Agent_Commission_Ledger_Name, s.ItemName AS Stock_Item_Name, CAST(0 AS decimal(18,4)) AS Discount_Amount, s.Amount, s.Quantity AS Quantity_Billed, s.Rate AS Last_Rate,
+ CASE WHEN s.Kind = 20 THEN 'Invoice' ELSE 'Delivery Note' END AS Voucher_Type_Name, CASE WHEN s.Kind = 20 THEN s.VoucherNumber ELSE '' END AS Invoice_No
+FROM StockVoucherLines s JOIN Vouchers v ON v.VouchersID = s.VouchersID LEFT JOIN LEDGER l ON l.ID = s.PartyLedgerID LEFT JOIN LEDGER ag ON ag.ID = v.AgentID WHERE s.Kind IN (20, 4)
+GO
+-- Item attributes: each stock item's stock group and stock category.
+CREATE VIEW vw_ItemAttributes AS SELECT si.Name AS ItemName, 'Stock Group' AS categoryname, sg.Name AS CategoryValue FROM tblStockItem si JOIN StockGroup sg ON sg.StockGroupID = si.Parentgroupid
+UNION ALL SELECT si.Name, 'Stock Category', c.Name FROM tblStockItem si JOIN tblStockCategory c ON c.ID = si.Categoryid
+GO
+-- The item lines of purchase orders (kind 12) and sales orders (kind 21).
+CREATE VIEW vw_BELMEVEL_POAnalysis AS SELECT s.VoucherDate AS [Date], s.VoucherNumber AS Voucher_No, COALESCE(l.Name, s.PartyName) AS Ledger_Name, s.ItemName AS Stock_Item_Name, s.Quantity AS Quantity_Billed, s.Rate, s.Amount FROM StockVoucherLines s LEFT JOIN LEDGER l ON l.ID = s.PartyLedgerID WHERE s.Kind = 12
+GO
+CREATE VIEW vw_BELMEVEL_SalesOrderAnalysis AS SELECT s.VoucherDate AS [Date], s.VoucherNumber AS Voucher_No, COALESCE(l.Name, s.PartyName) AS Ledger_Name, s.ItemName AS Stock_Item_Name, s.Quantity AS Quantity_Billed, s.Rate, s.Amount FROM StockVoucherLines s LEFT JOIN LEDGER l ON l.ID = s.PartyLedgerID WHERE s.Kind = 21
+GO
+CREATE VIEW vw_BELMEVEL_SalesOrder AS SELECT s.VoucherDate AS [Date], s.VoucherNumber AS Order_No, COALESCE(l.Name, s.PartyName) AS Ledger_Name, s.ItemName AS Stock_Item_Name, s.Rate, s.Quantity, CAST(0 AS decimal(18,4)) AS OtherAmount, s.Amount FROM StockVoucherLines s LEFT JOIN LEDGER l ON l.ID = s.PartyLedgerID WHERE s.Kind = 21
+GO
+-- What the tenders of the POS invoices (012 frmPOS: EntityType POSInvoice, the tenders' debit lines) took,
+-- in the tender's currency (tblTender.CurrencyID), else the company's.
+CREATE VIEW vw_BELMEVEL_POSReport AS SELECT v.VoucherDate AS [Date], v.VoucherNumber AS Voucher_No, t.Name AS Voucher_Type, COALESCE(c.Currency_Name, (SELECT MAX(CurrencySymbol) FROM CompanyFeatures)) AS CCY, bl.Name AS Bank_Ledger_Name, COALESCE(l.Name, v.PartyName) AS Ledger_Name, a.Amount AS Balance
+FROM AccountingAllocations a JOIN Vouchers v ON v.VouchersID = a.VouchersID LEFT JOIN VoucherType t ON t.VoucherType_Id = v.VoucherTypesID LEFT JOIN LEDGER bl ON bl.ID = a.LedgerID LEFT JOIN LEDGER l ON l.ID = v.PartyLedgerID
+ LEFT JOIN tblTender td ON td.ID = (SELECT MIN(x.ID) FROM tblTender x WHERE x.LedgerID = a.LedgerID) LEFT JOIN tblCurrency c ON c.Currency_ID = td.CurrencyID
+WHERE v.EntityType = 'POSInvoice' AND a.DeemedPositive = 1 AND v.IsCancelled = 0
 GO

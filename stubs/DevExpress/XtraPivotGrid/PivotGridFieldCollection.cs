@@ -1,5 +1,5 @@
 // Stand-in for DevExpress.XtraPivotGrid.PivotGridFieldCollection (DevExpress.XtraPivotGrid): the
-// fields of a pivot grid; a missing field name gives Nothing.
+// fields of a pivot grid by name (in any case, as the data's columns); a missing field name gives Nothing.
 using System.Collections.Generic;
 
 namespace DevExpress.XtraPivotGrid
@@ -10,7 +10,7 @@ namespace DevExpress.XtraPivotGrid
 
         public PivotGridFieldCollection(PivotGridControl owner) { this.owner = owner; }
 
-        public PivotGridField this[string fieldName] { get { return Find(f => f.FieldName == fieldName); } }
+        public PivotGridField this[string fieldName] { get { return Find(f => string.Equals(f.FieldName, fieldName, System.StringComparison.OrdinalIgnoreCase)); } }
 
         public new void Add(PivotGridField field) { field.Owner = owner; base.Add(field); owner.RefreshData(); }
 
