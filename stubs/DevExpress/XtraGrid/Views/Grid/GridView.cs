@@ -150,7 +150,7 @@ namespace DevExpress.XtraGrid.Views.Grid
             return false;
         }
 
-        /// <summary>Gives the first row of each group room for its band.</summary>
+        /// <summary>Gives the first row of each group room for its band (again after the rows are filtered).</summary>
         private void LayoutGroupRows()
         {
             GridControl grid = GridControl;
@@ -232,7 +232,7 @@ namespace DevExpress.XtraGrid.Views.Grid
                 TextBox box = new TextBox { Dock = DockStyle.Top, Text = dv.RowFilter };
                 Button ok = new Button { Text = "OK", DialogResult = DialogResult.OK, Dock = DockStyle.Bottom };
                 f.Controls.Add(box); f.Controls.Add(ok); f.AcceptButton = ok;
-                if (f.ShowDialog(GridControl.FindForm()) == DialogResult.OK) { dv.RowFilter = box.Text; ActiveFilterString = box.Text; }
+                if (f.ShowDialog(GridControl.FindForm()) == DialogResult.OK) { dv.RowFilter = box.Text; ActiveFilterString = box.Text; LayoutGroupRows(); }
             }
         }
 
@@ -244,6 +244,7 @@ namespace DevExpress.XtraGrid.Views.Grid
             object v = listBoxItem == null ? null : listBoxItem.Value;
             dv.RowFilter = v == null ? "" : "[" + column.FieldName + "] = '" + Convert.ToString(v).Replace("'", "''") + "'";
             ActiveFilterString = dv.RowFilter;
+            LayoutGroupRows();
         }
 
         private DataView DataViewOf()
