@@ -252,7 +252,7 @@ Partial Class frmChartsGallery
         '
         'rpDesign
         '
-        Me.rpDesign.Groups.AddRange(New DevExpress.XtraBars.Ribbon.RibbonPageGroup() {Me.rpgChartType, Me.rpgChartLayouts, Me.rpgChartStyles})
+        Me.rpDesign.Groups.AddRange(New DevExpress.XtraBars.Ribbon.RibbonPageGroup() {Me.rpgChartType, Me.rpgChartLayouts, Me.rpgChartStyles, Me.rpgExport})
         Me.rpDesign.Name = "rpDesign"
         Me.rpDesign.Text = "Design"
         '
@@ -286,18 +286,26 @@ Partial Class frmChartsGallery
         'rpgLabels
         '
         Me.rpgLabels.AllowTextClipping = False
+        Me.rpgLabels.ItemLinks.Add(Me.bsiChartTitle)
+        Me.rpgLabels.ItemLinks.Add(Me.bsiAxisTitles)
+        Me.rpgLabels.ItemLinks.Add(Me.bsiLegend)
+        Me.rpgLabels.ItemLinks.Add(Me.bsiDataLabels)
+        Me.rpgLabels.ItemLinks.Add(Me.bsiDataTable)
         Me.rpgLabels.Name = "rpgLabels"
         Me.rpgLabels.Text = "Labels"
         '
         'rpgAxes
         '
         Me.rpgAxes.AllowTextClipping = False
+        Me.rpgAxes.ItemLinks.Add(Me.bsiAxes)
+        Me.rpgAxes.ItemLinks.Add(Me.bsiGridlines)
         Me.rpgAxes.Name = "rpgAxes"
         Me.rpgAxes.Text = "Axes"
         '
         'rpgBackground
         '
         Me.rpgBackground.AllowTextClipping = False
+        Me.rpgBackground.ItemLinks.Add(Me.bsiPlotArea)
         Me.rpgBackground.Name = "rpgBackground"
         Me.rpgBackground.Text = "Background"
         '
@@ -309,6 +317,7 @@ Partial Class frmChartsGallery
         '
         'RibbonPageGroup2
         '
+        Me.RibbonPageGroup2.ItemLinks.Add(Me.bbiColors)
         Me.RibbonPageGroup2.Name = "RibbonPageGroup2"
         Me.RibbonPageGroup2.Text = "RibbonPageGroup2"
         '
@@ -319,6 +328,7 @@ Partial Class frmChartsGallery
         Me.bsiChartTitle.ItemAppearance.Normal.ForeColor = System.Drawing.Color.Red
         Me.bsiChartTitle.ItemAppearance.Normal.Options.UseForeColor = True
         Me.bsiChartTitle.LargeWidth = 82
+        Me.bsiChartTitle.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.bbiChartTitleNone), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiChartTitleCOT), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiChartTitleAboveChart)})
         Me.bsiChartTitle.Name = "bsiChartTitle"
         '
         'bbiChartTitleNone
@@ -346,6 +356,7 @@ Partial Class frmChartsGallery
         Me.bsiPlotArea.ItemAppearance.Normal.ForeColor = System.Drawing.Color.Red
         Me.bsiPlotArea.ItemAppearance.Normal.Options.UseForeColor = True
         Me.bsiPlotArea.LargeWidth = 82
+        Me.bsiPlotArea.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.bbiPlotAreaNone), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiPlotAreaShow)})
         Me.bsiPlotArea.Name = "bsiPlotArea"
         '
         'bsiAxisTitles
@@ -355,6 +366,7 @@ Partial Class frmChartsGallery
         Me.bsiAxisTitles.ItemAppearance.Normal.ForeColor = System.Drawing.Color.Red
         Me.bsiAxisTitles.ItemAppearance.Normal.Options.UseForeColor = True
         Me.bsiAxisTitles.LargeWidth = 82
+        Me.bsiAxisTitles.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.bsiAxisTitlesPHAT), New DevExpress.XtraBars.LinkPersistInfo(Me.bsiAxisTitlesPVAT)})
         Me.bsiAxisTitles.Name = "bsiAxisTitles"
         '
         'bsiLegend
@@ -364,6 +376,7 @@ Partial Class frmChartsGallery
         Me.bsiLegend.ItemAppearance.Normal.ForeColor = System.Drawing.Color.Red
         Me.bsiLegend.ItemAppearance.Normal.Options.UseForeColor = True
         Me.bsiLegend.LargeWidth = 82
+        Me.bsiLegend.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.bbiLegendNone), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiLegendShowLegendRight), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiLegendShowLegendTop), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiLegendShowLegendLeft), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiLegendShowLegendBottom), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiLegendOverlayLegendRight), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiLegendOverlayLegendLeft)})
         Me.bsiLegend.Name = "bsiLegend"
         '
         'bsiDataLabels
@@ -373,6 +386,7 @@ Partial Class frmChartsGallery
         Me.bsiDataLabels.ItemAppearance.Normal.ForeColor = System.Drawing.Color.Red
         Me.bsiDataLabels.ItemAppearance.Normal.Options.UseForeColor = True
         Me.bsiDataLabels.LargeWidth = 82
+        Me.bsiDataLabels.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.bbiDataLabelsColumnNone), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiDataLabelsColumnCenter), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiDataLabelsColumnOutsideEnd)})
         Me.bsiDataLabels.Name = "bsiDataLabels"
         '
         'bsiDataTable
@@ -382,6 +396,7 @@ Partial Class frmChartsGallery
         Me.bsiDataTable.ItemAppearance.Normal.ForeColor = System.Drawing.Color.Red
         Me.bsiDataTable.ItemAppearance.Normal.Options.UseForeColor = True
         Me.bsiDataTable.LargeWidth = 82
+        Me.bsiDataTable.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.bbiDataTableNone), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiDataTableShow), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiDataTableShowWithLegendKeys)})
         Me.bsiDataTable.Name = "bsiDataTable"
         '
         'bsiAxes
@@ -391,6 +406,7 @@ Partial Class frmChartsGallery
         Me.bsiAxes.ItemAppearance.Normal.ForeColor = System.Drawing.Color.Red
         Me.bsiAxes.ItemAppearance.Normal.Options.UseForeColor = True
         Me.bsiAxes.LargeWidth = 82
+        Me.bsiAxes.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.bsiAxesPHA), New DevExpress.XtraBars.LinkPersistInfo(Me.bsiAxesPVA)})
         Me.bsiAxes.Name = "bsiAxes"
         '
         'bsiGridlines
@@ -400,6 +416,7 @@ Partial Class frmChartsGallery
         Me.bsiGridlines.ItemAppearance.Normal.ForeColor = System.Drawing.Color.Red
         Me.bsiGridlines.ItemAppearance.Normal.Options.UseForeColor = True
         Me.bsiGridlines.LargeWidth = 82
+        Me.bsiGridlines.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.bsiGridlinesPHG), New DevExpress.XtraBars.LinkPersistInfo(Me.bsiGridlinesPVG)})
         Me.bsiGridlines.Name = "bsiGridlines"
         '
         'gddChartType
@@ -420,6 +437,7 @@ Partial Class frmChartsGallery
         Me.bsiExport.Id = 167
         Me.bsiExport.LargeGlyph = Global.BELMEVEL.SmartCharts.My.Resources.Resources.PrintXXX32
         Me.bsiExport.LargeWidth = 50
+        Me.bsiExport.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.bbiExportHTML), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiExportMHT), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiExportPDF), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiExportXLS), New DevExpress.XtraBars.LinkPersistInfo(Me.bsiExportImage)})
         Me.bsiExport.Name = "bsiExport"
         '
         'bbiPrintPreview
@@ -433,12 +451,14 @@ Partial Class frmChartsGallery
         '
         Me.bsiAxisTitlesPHAT.Caption = "Primary Horizontal Axis Title"
         Me.bsiAxisTitlesPHAT.Id = 26
+        Me.bsiAxisTitlesPHAT.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.bbiAxisTitlesPHATNone), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiAxisTitlesPHATTitleBelowAxis)})
         Me.bsiAxisTitlesPHAT.Name = "bsiAxisTitlesPHAT"
         '
         'bsiAxisTitlesPVAT
         '
         Me.bsiAxisTitlesPVAT.Caption = "Primary Vertucal Axis Title"
         Me.bsiAxisTitlesPVAT.Id = 31
+        Me.bsiAxisTitlesPVAT.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.bbiAxisTitlesPVATNone), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiAxisTitlesPVATRotated), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiAxisTitlesPVATVertical), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiAxisTitlesPVATHorizontal)})
         Me.bsiAxisTitlesPVAT.Name = "bsiAxisTitlesPVAT"
         '
         'bbiAxisTitlesPHATNone
@@ -565,6 +585,7 @@ Partial Class frmChartsGallery
         '
         Me.bsiGridlinesPHG.Caption = "Primary Horizontal Gridlines"
         Me.bsiGridlinesPHG.Id = 88
+        Me.bsiGridlinesPHG.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.bbiGridlinesPHGNone), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiGridlinesPHGMajor), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiGridlinesPHGMinor), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiGridlinesPHGMajorMinor)})
         Me.bsiGridlinesPHG.Name = "bsiGridlinesPHG"
         '
         'bbiGridlinesPHGNone
@@ -595,18 +616,21 @@ Partial Class frmChartsGallery
         '
         Me.bsiGridlinesPVG.Caption = "Primary Vertical Gridlines"
         Me.bsiGridlinesPVG.Id = 89
+        Me.bsiGridlinesPVG.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.bbiGridlinesPVGNone), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiGridlinesPVGMajor), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiGridlinesPVGMinor), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiGridlinesPVGMajorMinor)})
         Me.bsiGridlinesPVG.Name = "bsiGridlinesPVG"
         '
         'bsiAxesPHA
         '
         Me.bsiAxesPHA.Caption = "Primary Horizontal Axis"
         Me.bsiAxesPHA.Id = 92
+        Me.bsiAxesPHA.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.bbiAxesPHANone), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiAxesPHAShowLeftToRight), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiAxesPHAShowAxisWOLabeling), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiAxesPHAShowRightToLeft)})
         Me.bsiAxesPHA.Name = "bsiAxesPHA"
         '
         'bsiAxesPVA
         '
         Me.bsiAxesPVA.Caption = "Primary Vertical Axis"
         Me.bsiAxesPVA.Id = 97
+        Me.bsiAxesPVA.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.bbiAxesPVANone), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiAxesPVAShowDefault)})
         Me.bsiAxesPVA.Name = "bsiAxesPVA"
         '
         'bbiGridlinesPVGNone
@@ -705,6 +729,7 @@ Partial Class frmChartsGallery
         '
         Me.bsiExportImage.Caption = "Export to Image"
         Me.bsiExportImage.Id = 197
+        Me.bsiExportImage.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.bbiExportImageBMP), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiExportImageGIF), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiExportImageJPEG), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiExportImagePNG), New DevExpress.XtraBars.LinkPersistInfo(Me.bbiExportImageTIFF)})
         Me.bsiExportImage.Name = "bsiExportImage"
         '
         'bbiExportImageBMP
@@ -760,7 +785,7 @@ Partial Class frmChartsGallery
         ChartTitle1.Text = "Chart Title"
         ChartTitle2.Text = "Chart Title"
         ChartTitle3.Text = "Chart Title"
-        Me.ChartControl1.Titles.AddRange(New DevExpress.XtraCharts.ChartTitle() {ChartTitle1, ChartTitle2, ChartTitle3})
+        Me.ChartControl1.Titles.AddRange(New DevExpress.XtraCharts.ChartTitle() {ChartTitle1})
         Me.ChartControl1.TitleTemplate = ChartTitle3
         Me.ChartControl1.Visible = False
         '

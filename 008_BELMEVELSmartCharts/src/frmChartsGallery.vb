@@ -132,6 +132,15 @@ Public Class frmChartsGallery
 
     Delegate Sub ExportToHandler(ByVal filename As String)
     Private Sub ExportTo([filter] As String, ByVal [extension] As String, ByVal [export] As ExportToHandler)
+        ' As the smart list's export: the save dialog asks for the file, which the handler writes.
+        Me.SaveFileDialog1.Filter = [filter]
+        Me.SaveFileDialog1.DefaultExt = [extension]
+        Me.SaveFileDialog1.FileName = "Chart" & [extension]
+        If Me.SaveFileDialog1.ShowDialog(Me) = DialogResult.OK Then
+            Me.Cursor = Cursors.WaitCursor
+            [export](Me.SaveFileDialog1.FileName)
+            Me.Cursor = Cursors.Default
+        End If
     End Sub
 
     Private Sub bbiExportPDF_ItemClick(sender As Object, e As ItemClickEventArgs)
@@ -148,21 +157,27 @@ Public Class frmChartsGallery
     End Sub
 
     Private Sub ExportToImage([filter] As String, ByVal [extension] As String, ByVal [format] As ImageFormat)
+        ExportTo([filter], [extension], Sub(filename) ChartControl1.ExportToImage(filename, [format]))
     End Sub
 
-    Private Sub bbiExportImageBMP_ItemClick(sender As Object, e As ItemClickEventArgs)
+    Private Sub bbiExportImageBMP_ItemClick(sender As Object, e As ItemClickEventArgs) Handles bbiExportImageBMP.ItemClick
+        ExportToImage("Bitmap|*.bmp", ".bmp", ImageFormat.Bmp)
     End Sub
 
-    Private Sub bbiExportImageGIF_ItemClick(sender As Object, e As ItemClickEventArgs)
+    Private Sub bbiExportImageGIF_ItemClick(sender As Object, e As ItemClickEventArgs) Handles bbiExportImageGIF.ItemClick
+        ExportToImage("GIF|*.gif", ".gif", ImageFormat.Gif)
     End Sub
 
-    Private Sub bbiExportImageJPEG_ItemClick(sender As Object, e As ItemClickEventArgs)
+    Private Sub bbiExportImageJPEG_ItemClick(sender As Object, e As ItemClickEventArgs) Handles bbiExportImageJPEG.ItemClick
+        ExportToImage("JPEG|*.jpg", ".jpg", ImageFormat.Jpeg)
     End Sub
 
-    Private Sub bbiExportImagePNG_ItemClick(sender As Object, e As ItemClickEventArgs)
+    Private Sub bbiExportImagePNG_ItemClick(sender As Object, e As ItemClickEventArgs) Handles bbiExportImagePNG.ItemClick
+        ExportToImage("PNG|*.png", ".png", ImageFormat.Png)
     End Sub
 
-    Private Sub bbiExportImageTIFF_ItemClick(sender As Object, e As ItemClickEventArgs)
+    Private Sub bbiExportImageTIFF_ItemClick(sender As Object, e As ItemClickEventArgs) Handles bbiExportImageTIFF.ItemClick
+        ExportToImage("TIFF|*.tif", ".tif", ImageFormat.Tiff)
     End Sub
 
 
@@ -413,12 +428,11 @@ Public Class frmChartsGallery
 
     'ChartTitle
     Private Sub bbiChartTitleNone_ItemClick(sender As Object, e As ItemClickEventArgs) Handles bbiChartTitleNone.ItemClick
-        ' Only the first of the three titles added in the designer is hidden. The other two and
-        ' the TitleTemplate stay as they are.
+        ' The title the designer adds is hidden; the TitleTemplate stays as it is.
         ChartControl1.Titles(0).Visible = False
     End Sub
     Private Sub bbiChartTitleAboveChart_ItemClick(sender As Object, e As ItemClickEventArgs) Handles bbiChartTitleAboveChart.ItemClick
-        ' Shows the same first title again. This handler and the None handler must keep using the
+        ' Shows the designer's title again. This handler and the None handler must keep using the
         ' same index.
         ChartControl1.Titles(0).Visible = True
 

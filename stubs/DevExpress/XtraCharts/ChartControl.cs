@@ -1,6 +1,7 @@
 // Stand-in for DevExpress.XtraCharts.ChartControl (DevExpress.XtraCharts.UI): a Control that
 // draws its visible titles, the axes of an XYDiagram and each series' points as bars, lines,
-// areas, points or a pie (after the series' View), and the legend when visible.
+// areas, points or a pie (after the series' View), and the legend when visible; exports that
+// drawing as an image.
 using System;
 using System.ComponentModel;
 using System.Drawing;
@@ -42,6 +43,16 @@ namespace DevExpress.XtraCharts
 
         public void BeginInit() { }
         public void EndInit() { Invalidate(); }
+
+        /// <summary>Saves the chart as drawn (at its size) as an image file of that format.</summary>
+        public void ExportToImage(string filePath, System.Drawing.Imaging.ImageFormat format)
+        {
+            using (var bmp = new Bitmap(Math.Max(Width, 1), Math.Max(Height, 1)))
+            {
+                using (var g = Graphics.FromImage(bmp)) { g.Clear(BackColor.A == 0 ? Color.White : BackColor); OnPaint(new PaintEventArgs(g, new Rectangle(Point.Empty, bmp.Size))); }
+                bmp.Save(filePath, format);
+            }
+        }
 
         protected override void OnPaint(PaintEventArgs e)
         {

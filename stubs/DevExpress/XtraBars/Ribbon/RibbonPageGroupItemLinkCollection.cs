@@ -1,6 +1,6 @@
 // Stand-in for DevExpress.XtraBars.Ribbon.RibbonPageGroupItemLinkCollection (DevExpress.XtraBars.Ribbon):
 // the items of a ribbon group; each becomes a button: a plain item raises ItemClick, an item
-// with a menu (sub item, gallery) shows that menu.
+// with a menu (sub item, gallery) shows that menu, a sub item's own menu under its entry.
 using System.Collections.ObjectModel;
 using System.Windows.Forms;
 
@@ -23,14 +23,25 @@ namespace DevExpress.XtraBars.Ribbon
                 // a menu of its own whose entries click the item's entries (the item's own drop-down,
                 // shown without an owner, does not stay open under Mono)
                 var menu = new ContextMenuStrip();
-                foreach (ToolStripItem t in entry.DropDownItems)
-                {
-                    var src = t;
-                    menu.Items.Add(src is ToolStripSeparator ? (ToolStripItem)new ToolStripSeparator() : new ToolStripMenuItem(src.Text, src.Image, delegate { src.PerformClick(); }) { Enabled = src.Enabled });
-                }
+                Copy(entry.DropDownItems, menu.Items);
                 menu.Show(button, 0, button.Height);
             };
             host.Controls.Add(button);
+        }
+
+        /// <summary>Copies a menu's entries (a sub menu's entries under their own entry).</summary>
+        private static void Copy(ToolStripItemCollection from, ToolStripItemCollection to)
+        {
+            foreach (ToolStripItem t in from)
+            {
+                var src = t;
+                var sub = src as ToolStripMenuItem;
+                if (src is ToolStripSeparator) { to.Add(new ToolStripSeparator()); continue; }
+                var copy = new ToolStripMenuItem(src.Text, src.Image) { Enabled = src.Enabled };
+                if (sub != null && sub.HasDropDownItems) Copy(sub.DropDownItems, copy.DropDownItems);
+                else copy.Click += delegate { src.PerformClick(); };
+                to.Add(copy);
+            }
         }
     }
 }
