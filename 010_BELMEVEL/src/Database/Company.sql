@@ -1876,9 +1876,9 @@ CREATE VIEW vw_BELMEVEL_LedgerBalances AS SELECT g.Name AS [Group], l.Name AS Le
  COALESCE(l.OpeningBalance, 0) + COALESCE((SELECT SUM(CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END) FROM AccountingAllocations a JOIN Vouchers v ON v.VouchersID = a.VouchersID WHERE a.LedgerID = l.ID AND v.IsCancelled = 0 AND v.IsOptional = 0), 0) AS Balance
 FROM LEDGER l LEFT JOIN [Group] g ON g.GroupID = l.ParentID
 GO
--- The stock lines that move stock (Direction not 0), with the item's stock group and the voucher's party.
+-- The stock lines that move stock (Direction not 0), with the item's stock group (Primary when none, 0) and the voucher's party.
 CREATE VIEW vw_BELMEVEL_StockSummaryPivot AS SELECT s.ItemName AS Stock_Item_Name, sg.Name AS Stock_Group_Name, s.VoucherTypeName AS Voucher_Type, s.VoucherDate AS [Date], s.Quantity AS Quantity_Billed, s.VoucherNumber AS Form_No, s.Amount, v.Reference AS Bill_No, COALESCE(l.Name, s.PartyName) AS Ledger_Name, s.Rate
-FROM StockVoucherLines s JOIN Vouchers v ON v.VouchersID = s.VouchersID LEFT JOIN tblStockItem si ON si.ID = s.StockItemsID LEFT JOIN StockGroup sg ON sg.StockGroupID = si.Parentgroupid LEFT JOIN LEDGER l ON l.ID = s.PartyLedgerID WHERE s.Direction <> 0
+FROM StockVoucherLines s JOIN Vouchers v ON v.VouchersID = s.VouchersID LEFT JOIN tblStockItem si ON si.ID = s.StockItemsID LEFT JOIN StockGroup sg ON sg.StockGroupID = COALESCE(NULLIF(si.Parentgroupid, 0), 1) LEFT JOIN LEDGER l ON l.ID = s.PartyLedgerID WHERE s.Direction <> 0
 GO
 -- The same under the entity names StockSummaryUnitsPivotReport joins (a GUID is the row's ID).
 CREATE VIEW ENT_Voucher AS SELECT v.VouchersID AS Voucher_GUID, v.PartyLedgerID AS Ledger_GUID, t.Name AS Voucher_Type, v.VoucherDate AS [Date], v.VoucherNumber AS Voucher_No, v.Reference AS Bill_No, v.IsCancelled AS Is_Cancelled FROM Vouchers v LEFT JOIN VoucherType t ON t.VoucherType_Id = v.VoucherTypesID WHERE v.IsOptional = 0
@@ -1887,7 +1887,7 @@ CREATE VIEW ENT_VoucherItem AS SELECT VouchersID AS Voucher_GUID, StockItemsID A
 GO
 CREATE VIEW ENT_Ledger AS SELECT ID AS Ledger_GUID, Name AS Ledger_Name FROM LEDGER
 GO
-CREATE VIEW ENT_StockItem AS SELECT ID AS Stock_Item_GUID, Name AS Stock_Item_Name, Parentgroupid AS Stock_Group_Id FROM tblStockItem
+CREATE VIEW ENT_StockItem AS SELECT ID AS Stock_Item_GUID, Name AS Stock_Item_Name, COALESCE(NULLIF(Parentgroupid, 0), 1) AS Stock_Group_Id FROM tblStockItem
 GO
 CREATE VIEW ENT_StockGroup AS SELECT StockGroupID AS Stock_Group_GUID, Name AS Stock_Group_Name FROM StockGroup
 GO
@@ -1898,7 +1898,7 @@ CREATE VIEW vw_BELMEVEL_SalesReportWithCommission AS SELECT s.VoucherDate AS [Da
 FROM StockVoucherLines s JOIN Vouchers v ON v.VouchersID = s.VouchersID LEFT JOIN LEDGER l ON l.ID = s.PartyLedgerID LEFT JOIN LEDGER ag ON ag.ID = v.AgentID WHERE s.Kind IN (20, 4)
 GO
 -- Item attributes: each stock item's stock group and stock category.
-CREATE VIEW vw_ItemAttributes AS SELECT si.Name AS ItemName, 'Stock Group' AS categoryname, sg.Name AS CategoryValue FROM tblStockItem si JOIN StockGroup sg ON sg.StockGroupID = si.Parentgroupid
+CREATE VIEW vw_ItemAttributes AS SELECT si.Name AS ItemName, 'Stock Group' AS categoryname, sg.Name AS CategoryValue FROM tblStockItem si JOIN StockGroup sg ON sg.StockGroupID = COALESCE(NULLIF(si.Parentgroupid, 0), 1)
 UNION ALL SELECT si.Name, 'Stock Category', c.Name FROM tblStockItem si JOIN tblStockCategory c ON c.ID = si.Categoryid
 GO
 -- The item lines of purchase orders (kind 12) and sales orders (kind 21).
