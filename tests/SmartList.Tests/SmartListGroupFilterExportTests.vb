@@ -79,6 +79,12 @@ Public Class SmartListGroupFilterExportTests
             Assert.Equal(2, grid.Rows.Count)
             ' Each row opens its ledger's group: its band sits above the row's own cells.
             Assert.All(grid.Rows.Cast(Of DataGridViewRow)(), Sub(r) Assert.True(r.Height >= grid.RowTemplate.Height + 20, r.Height.ToString()))
+
+            ' Another list then shows its rows' text at the top of each row (no band above it).
+            DirectCast(f.Controls.Find("cboViews", True).Single(), DevExpress.XtraEditors.LookUpEdit).EditValue = "Today's Sales Transactions"
+            Application.DoEvents()
+            Assert.Equal(3, grid.Rows.Count)
+            Assert.All(grid.Rows.Cast(Of DataGridViewRow)(), Sub(r) Assert.Equal(0, r.InheritedStyle.Padding.Top))
         End Using
     End Sub
     <Fact>

@@ -161,7 +161,8 @@ namespace DevExpress.XtraGrid.Views.Grid
             foreach (DataGridViewRow r in grid.Rows)
             {
                 bool first = g.Count > 0 && IsFirstOfGroup(r.Index, g);
-                r.DefaultCellStyle.Padding = new Padding(0, first ? GroupBand : 0, 0, 0);
+                // a style of the row's own (Mono's rows share their template's style object)
+                r.DefaultCellStyle = new DataGridViewCellStyle(r.DefaultCellStyle) { Padding = new Padding(0, first ? GroupBand : 0, 0, 0) };
                 r.Height = grid.RowTemplate.Height + (first ? GroupBand : 0);
             }
         }
