@@ -225,7 +225,8 @@ Imports System.IO
 	End Function
 
 	''' <summary>
-	''' For each kept record: insert it back into its table with its own key, and mark it restored.
+	''' For each kept record: insert it back into its table with its own key, and mark it restored;
+	''' then the window leaves the restore list (TRestoreMaster).
 	''' </summary>
 	Public Function RestoreCommands(ByVal rows As DataRow()) As BELMEVEL.General.Command() Implements IBaseEntity.RestoreCommands
 		Dim commands As New List(Of BELMEVEL.General.Command)
@@ -235,6 +236,10 @@ Imports System.IO
 			restored.Parameters.Add("@ID", kept("ID"))
 			commands.Add(restored)
 		Next
+		' Every kept record is back: the window is no longer listed for restore.
+		Dim listed As New BELMEVEL.General.Command("DELETE FROM TRestoreMaster WHERE WindowID = @WindowID")
+		listed.Parameters.Add("@WindowID", DeletedDataWindowID)
+		commands.Add(listed)
 		Return commands.ToArray()
 	End Function
 
@@ -569,7 +574,11 @@ Imports System.IO
 		Me.Controls.Add(pivot)
 		pivot.BringToFront()
 		grd.Visible = False
-		report.LayoutData(pivot, CStr(report.GetViewsList()(0)))
+		' A report without views (GetViewsList Nothing) is laid out with none; its data is loaded
+		' before the layout (Attributes lays out what GetData loaded).
+		Dim view As String = If(report.GetViewsList() Is Nothing, Nothing, CStr(report.GetViewsList()(0)))
+		report.GetData(view)
+		report.LayoutData(pivot, view)
 		SharedSmartListFunctions.PivotGrid = pivot
 		BELMEVEL.GlobalFunctions.CenterControl(Me, e.Item.Caption)
 	End Sub

@@ -4,7 +4,8 @@
 // values and row count; a column header's right-click menu (ShowGridMenu) sorts, groups and opens
 // the column chooser. Master-detail rows are not shown: those calls keep their state only. It
 // forwards the grid's cell formatting, row painting, editing and validating as the view's
-// events, and applies Editable, AllowColumnResizing and AllowColumnMoving to the grid.
+// events, and applies Editable, AllowColumnResizing and AllowColumnMoving to the grid; a ticked
+// check box is posted to its row at once.
 using System;
 using System.Collections.Generic;
 using System.ComponentModel;
@@ -121,6 +122,13 @@ namespace DevExpress.XtraGrid.Views.Grid
                 foreach (GridColumn c in g) parts.Add((string.IsNullOrEmpty(c.Caption) ? c.FieldName : c.Caption) + ": " + Convert.ToString(GetRowCellValue(e.RowIndex, c)));
                 e.Graphics.DrawString(string.Join(", ", parts) + " (" + n + (n == 1 ? " item)" : " items)"), grid.Font, SystemBrushes.ControlText, band.X + 4, band.Y + 3);
             };
+            // A check box's click is posted to its row at once, as the grid's check editor does.
+            grid.CellValueChanged += delegate (object s, DataGridViewCellEventArgs e)
+            {
+                if (grid.MainView != this || e.RowIndex < 0 || e.ColumnIndex < 0 || !(grid.Rows[e.RowIndex].Cells[e.ColumnIndex] is DataGridViewCheckBoxCell)) return;
+                DataRowView drv = grid.Rows[e.RowIndex].DataBoundItem as DataRowView;
+                if (drv != null) drv.EndEdit();
+            };
             grid.CellValidating += delegate (object s, DataGridViewCellValidatingEventArgs e)
             {
                 if (grid.MainView != this || ValidatingEditor == null) return;
@@ -142,7 +150,7 @@ namespace DevExpress.XtraGrid.Views.Grid
             return false;
         }
 
-        /// <summary>Gives the first row of each group room for its band.</summary>
+        /// <summary>Gives the first row of each group room for its band (again after the rows are filtered).</summary>
         private void LayoutGroupRows()
         {
             GridControl grid = GridControl;
@@ -153,7 +161,8 @@ namespace DevExpress.XtraGrid.Views.Grid
             foreach (DataGridViewRow r in grid.Rows)
             {
                 bool first = g.Count > 0 && IsFirstOfGroup(r.Index, g);
-                r.DefaultCellStyle.Padding = new Padding(0, first ? GroupBand : 0, 0, 0);
+                // a style of the row's own (Mono's rows share their template's style object)
+                r.DefaultCellStyle = new DataGridViewCellStyle(r.DefaultCellStyle) { Padding = new Padding(0, first ? GroupBand : 0, 0, 0) };
                 r.Height = grid.RowTemplate.Height + (first ? GroupBand : 0);
             }
         }
@@ -224,7 +233,7 @@ namespace DevExpress.XtraGrid.Views.Grid
                 TextBox box = new TextBox { Dock = DockStyle.Top, Text = dv.RowFilter };
                 Button ok = new Button { Text = "OK", DialogResult = DialogResult.OK, Dock = DockStyle.Bottom };
                 f.Controls.Add(box); f.Controls.Add(ok); f.AcceptButton = ok;
-                if (f.ShowDialog(GridControl.FindForm()) == DialogResult.OK) { dv.RowFilter = box.Text; ActiveFilterString = box.Text; }
+                if (f.ShowDialog(GridControl.FindForm()) == DialogResult.OK) { dv.RowFilter = box.Text; ActiveFilterString = box.Text; LayoutGroupRows(); }
             }
         }
 
@@ -236,6 +245,7 @@ namespace DevExpress.XtraGrid.Views.Grid
             object v = listBoxItem == null ? null : listBoxItem.Value;
             dv.RowFilter = v == null ? "" : "[" + column.FieldName + "] = '" + Convert.ToString(v).Replace("'", "''") + "'";
             ActiveFilterString = dv.RowFilter;
+            LayoutGroupRows();
         }
 
         private DataView DataViewOf()
