@@ -1897,7 +1897,7 @@ GO
 -- i25: a stock line's discount % (007 InventoryAllocations.GetSQLString writes it, AccountingAllocation.LoadAllocations
 -- reads it back; 012 frmPOS shows it again on a reopened bill).
 ALTER TABLE InventoryAllocation ADD Discount decimal(18,4) NULL
-
+GO
 -- i28 (011 smart lists: the Transactions view above gives each stock line of a ledger line (Item Name,
 -- Quantity, Rate per Unit, Item Amount, Unit of Measure; Amount is then the item's) and the ledger's
 -- group; [Item Tax Table].Section is 1 on the lines of a sales voucher (kind 20), which "Today's Sales
