@@ -34,6 +34,7 @@ Public Class CommissionJournalTests
                 Dim reopened As Form = main.MdiChildren.Last(Function(c) c.GetType().Name = "frmCommissionJournal" AndAlso c IsNot f)
                 Assert.Equal("Agent Mohan Commission Out COM-9", reopened.Controls.Find("cboAgentName", True).Single().Text & " " & reopened.Controls.Find("cboExpenseLedger", True).Single().Text & " " & reopened.Controls.Find("txtReferenceNo", True).Single().Text)
             End Sub))
+        db.Execute("HomeCo", "DELETE FROM Vouchers WHERE VoucherNumber = 'S-905' OR Reference = 'COM-9'")
     End Sub
 
     <Fact>

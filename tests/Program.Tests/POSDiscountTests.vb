@@ -12,10 +12,12 @@ Public Class POSDiscountTests
     <Fact>
     Public Sub AReopenedBillShowsItsLinesDiscount()
         db.Execute("HomeCo", "INSERT INTO tblStockItem (Name) VALUES ('Lamp D')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Shop Sales D', 230)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Drawer D', 210)", "INSERT INTO tblTender (Name, LedgerID) SELECT 'Drawer tender', ID FROM LEDGER WHERE Name = 'Drawer D'")
+        ' The payment options list the tenders 1 to 3 only (SALESTYPE); the first of them with a ledger is paid with.
+        Dim tender As String = CStr(db.Query("HomeCo", "SELECT TOP 1 t.Name FROM tblTender t INNER JOIN LEDGER l ON l.ID = t.LedgerID WHERE t.ID IN (1, 2, 3) ORDER BY t.ID").Rows(0)(0))
         Answering(Sub(d)
                       Dim tenders As GridExtensions.DataEntryGrid = d.Controls.Find("grd", True).OfType(Of GridExtensions.DataEntryGrid)().SingleOrDefault()
                       If tenders Is Nothing Then d.Close() : Return
-                      OtherVoucherWindowsTests.Enter(d, "grd", Enumerable.Range(1, tenders.RowCount).Single(Function(r) tenders(r, 1).Text = "Drawer tender"), 3, "270")
+                      OtherVoucherWindowsTests.Enter(d, "grd", Enumerable.Range(1, tenders.RowCount).Single(Function(r) tenders(r, 1).Text = tender), 3, "270")
                       CType(d.Controls.Find("btnAccept", True).Single(), Button).PerformClick()
                   End Sub,
                   Sub() ScreenDriving.WithMain(
