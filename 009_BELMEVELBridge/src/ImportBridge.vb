@@ -236,7 +236,14 @@ Public Class ImportBridge
         mainIterForMaster = navForMaster.Select("//VOUCHERTYPE", nsmgr)
         While mainIterForMaster.MoveNext()
             Dim name As String = MasterName(mainIterForMaster.Current)
-            If name <> "" Then AddMaster(rsVoucherType, pVoucherTypes, "VoucherTypesID", "Name", name, "VoucherTypesAbbr", ChildText(mainIterForMaster.Current, "ABBR"))
+            If name = "" Then Continue While
+            Dim id As Integer = AddMaster(rsVoucherType, pVoucherTypes, "VoucherTypesID", "Name", name, "VoucherTypesAbbr", ChildText(mainIterForMaster.Current, "ABBR"))
+            ' The type's VoucherType row (same ID, its kind the PARENT), which the vouchers gallery and voucher window read.
+            Dim cmd As New ADODB.Command With {.ActiveConnection = cn, .CommandText = "SET IDENTITY_INSERT VoucherType ON; INSERT INTO VoucherType (VoucherType_Id, Name, TypeOfVoucher) SELECT ?, ?, (SELECT MIN(PkPrimaryID) FROM tblPrimaryVoucherType WHERE Primary_VoucherType = ?) WHERE NOT EXISTS (SELECT 1 FROM VoucherType WHERE VoucherType_Id = ?); SET IDENTITY_INSERT VoucherType OFF"}
+            For Each value As Object In New Object() {id, name, ChildText(mainIterForMaster.Current, "PARENT"), id}
+                cmd.Parameters.Append(cmd.CreateParameter("", If(TypeOf value Is Integer, ADODB.DataTypeEnum.adInteger, ADODB.DataTypeEnum.adVarWChar), ADODB.ParameterDirectionEnum.adParamInput, 255, value))
+            Next
+            cmd.Execute()
         End While
         rsVoucherType.Close()
     End Sub

@@ -9,22 +9,17 @@ Public Class Attachment : Inherits BaseChildEntity : Implements IAttachment
 #Region "Constructors"
 Public Sub New(ByVal _view As AttachmentView, ByVal row As DataRow)
 
-        ' Chains to the view-only BaseChildEntity constructor. The two-argument overload there
-        ' throws NotSupportedException, so the row cannot be passed on.
-        MyBase.New(DirectCast(Nothing, BaseView))
-
+        MyBase.New(_view, row)
     End Sub
 Public Sub New(ByVal _view As AttachmentView)
-
-        MyBase.New(DirectCast(Nothing, BaseView))
-
+        MyBase.New(_view)
     End Sub
 #End Region
 
 #Region "Public Properties"
 Public ReadOnly Property View() As IAttachmentView Implements IAttachment.View
 Get
-Return Nothing
+Return TryCast(m_view, IAttachmentView)
 End Get
 End Property
 
@@ -37,39 +32,40 @@ End Property
         End Set
     End Property
 
+    ''' <summary>The file's bytes, read from where it was attached (FilePath); Nothing when it is gone.</summary>
     Public Property Data() As Byte() Implements IAttachment.Data
         Get
-            Return Nothing
+            If Not IO.File.Exists(FilePath) Then Return Nothing
+            Return IO.File.ReadAllBytes(FilePath)
         End Get
         Set(ByVal value As Byte())
 
         End Set
     End Property
 
+    ''' <summary>The ATTACHMENTS columns, as the voucher's attachments (012 frmAttachments) fill them.</summary>
     Public Property Extension() As String Implements IAttachment.Extension
         Get
-            Return ""
+            Return CStr(GetColumnValue("EXTENSION", ""))
         End Get
         Set(ByVal value As String)
-
+            SetColumnValue("EXTENSION", value)
         End Set
     End Property
-
     Public Property FileName() As String Implements IAttachment.FileName
         Get
-            Return ""
+            Return CStr(GetColumnValue("FILENAME", ""))
         End Get
         Set(ByVal value As String)
-
+            SetColumnValue("FILENAME", value)
         End Set
     End Property
-
     Public Property FilePath() As String Implements IAttachment.FilePath
         Get
-            Return ""
+            Return CStr(GetColumnValue("SERVERFILENAME", ""))
         End Get
         Set(ByVal value As String)
-
+            SetColumnValue("SERVERFILENAME", value)
         End Set
     End Property
 
@@ -95,14 +91,15 @@ End Property
 #End Region
 
 #Region "Public Methods"
+    ''' <summary>Writes the attachment's row (under its owner's GUID, set when it was made).</summary>
     Public Overrides Sub Save(ByVal parentId As Integer)
+        m_view.UpdateBaseView(Me)
     End Sub
     Public Overrides Function IsValid() As Boolean
-        Return False
+        Return True
     End Function
-
     Protected Overrides Function GetView() As IBaseView
-        Return Nothing
+        Return m_view
     End Function
 
     ''' <summary>
@@ -132,12 +129,18 @@ Public Class AttachmentView : Inherits BaseChildView : Implements IAttachmentVie
 
 #Region "Constructors"
     Public Sub New(ByVal owner As BaseEntity, ByVal bLoadAllData As Boolean)
-        MyBase.New(DirectCast(Nothing, BaseEntity), "", "")
+        Me.New(owner)
     End Sub
-
+    ''' <summary>The owner's attachments: the ATTACHMENTS rows of its GUID, as a voucher's are kept.</summary>
     Public Sub New(ByVal owner As BaseEntity)
-        MyBase.New(DirectCast(Nothing, BaseEntity), "", "")
+        MyBase.New(owner, "ATTACHMENTS", "ID")
+        DataTable = New DBMisc().GetDataTableSQL("SELECT * FROM ATTACHMENTS WHERE GUID = @p0 ORDER BY ID", OwnerGuid)
     End Sub
+    Private ReadOnly Property OwnerGuid() As String
+        Get
+            Return CStr(Owner.GetColumnValue("GUID", ""))
+        End Get
+    End Property
 
     Public Sub New()
         MyBase.New(DirectCast(Nothing, BaseEntity), "", "")
@@ -153,7 +156,7 @@ Public Class AttachmentView : Inherits BaseChildView : Implements IAttachmentVie
 #Region "Public Properties And Method"
 Public Overrides ReadOnly Property OwnerEntityFieldName() As String
 Get
-Return ""
+Return "GUID"
 End Get
 End Property
 
@@ -162,14 +165,16 @@ End Property
     End Function
 
 Protected Overrides Function GetEntityFromDataRow(ByVal row As DataRow) As IBaseEntity
-Return Nothing
+Return New Attachment(Me, row)
 End Function
 
 Public Overrides Sub Delete()
 End Sub
 
 Public Function CreateAttachment() As IAttachment
-Return Nothing
+        Dim att As New Attachment(Me)
+        att("GUID") = OwnerGuid
+        Return att
 End Function
 
 #End Region

@@ -1113,13 +1113,19 @@ Partial Public Class Ledger
         End Get
     End Property
     'Address Table
+    ' The ledger's addresses are the rows whose LedgerID is the ledger's ID.
     Public Function CreateAddressDetailsRow() As ILedgerAddressDetail Implements ILedger.CreateAddressDetailsRow
-
+        Dim detail As New LedgerAddressDetail(CType(AddressDetails, LedgerAddressDetailView))
+        detail("LedgerID") = ID
+        Return detail
     End Function
+
+    <NonSerialized()> Private m_addressDetails As LedgerAddressDetailView
 
     Public ReadOnly Property AddressDetails() As ILedgerAddressDetailView Implements ILedger.AddressDetails
         Get
-
+            If m_addressDetails Is Nothing OrElse m_addressDetails.Owner IsNot Me Then m_addressDetails = New LedgerAddressDetailView(Me)
+            Return m_addressDetails
         End Get
     End Property
     Public Function CreateExciseOpeningBalanceDetail() As ILedgerExciseOpeningBalanceDetail Implements ILedger.CreateExciseOpeningBalanceDetail
@@ -1132,13 +1138,14 @@ Partial Public Class Ledger
         End Get
     End Property
 
+    ' The ledger's attachments are kept under its GUID, as a voucher's are.
     Public Function CreateAttachment() As IAttachment Implements ILedger.CreateAttachment
-
+        Return CType(Attachment, AttachmentView).CreateAttachment()
     End Function
 
     Public ReadOnly Property Attachment() As IAttachmentView Implements ILedger.Attachment
         Get
-
+            Return New AttachmentView(Me)
         End Get
     End Property
 #End Region
@@ -1282,8 +1289,9 @@ Partial Public Class Ledger
 
     Public Function GetAttachments() As IList Implements ILedger.GetAttachments
         Dim list As New AttachmentCollection
-        For i As Integer = 0 To Attachment.Count - 1
-            list.Add(CType(Attachment.GetEntity(i), Attachment))
+        Dim view As IAttachmentView = Attachment
+        For i As Integer = 0 To view.Count - 1
+            list.Add(CType(view.GetEntity(view.DataTable.Rows(i)), Attachment))
         Next
         Return list
     End Function

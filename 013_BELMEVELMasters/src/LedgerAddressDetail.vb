@@ -29,7 +29,7 @@ Public Class LedgerAddressDetail
     ''' created for.
     ''' </summary>
     Public Sub New(ByVal _view As LedgerAddressDetailView, ByVal row As DataRow)
-        MyBase.New(_view)
+        MyBase.New(_view, row)
     End Sub
     Public Sub New(ByVal _view As LedgerAddressDetailView)
         MyBase.New(_view)
@@ -289,7 +289,8 @@ Public Class LedgerAddressDetail
         If Me.Row("LedGerAddressDetailID") Is Nothing Then
             Row("LedGerAddressDetailID") = DBNull.Value
         End If
-
+        Me("LedgerID") = OwnerID
+        m_view.UpdateBaseView(Me)
         Return True
     End Function
 
@@ -392,7 +393,7 @@ Public Class LedgerAddressDetail
 
     Public ReadOnly Property IsDirty() As Boolean Implements ILedgerAddressDetail.IsDirty
         Get
-            Return Row IsNot Nothing AndAlso (Row.RowState = DataRowState.Added OrElse Row.RowState = DataRowState.Modified)
+            Return Row IsNot Nothing AndAlso (EntityHasChanged OrElse Row.RowState = DataRowState.Added OrElse Row.RowState = DataRowState.Modified)
         End Get
     End Property
 

@@ -42,6 +42,7 @@ Public Class LedgerAddressDetailView
     Public Overrides Function GetByPrimaryKey(ByVal id As Integer) As IBaseEntity
     End Function
     Protected Overrides Function GetEntityFromDataRow(ByVal row As System.Data.DataRow) As IBaseEntity
+        Return New LedgerAddressDetail(Me, row)
     End Function
 
     Public Overrides Sub Delete()

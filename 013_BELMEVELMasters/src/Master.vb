@@ -1584,8 +1584,9 @@ Public Class ExportToExcel
     End Sub
 
     ''' <summary>
-    ''' Writes the ledger template to the given path: one column holding the name of every
-    ''' ledger.
+    ''' Writes the ledger template to the given path: every ledger with the columns the import
+    ''' (ImportFromExcel.ImportLedger) reads: name, group, bank details, narration, group, balance
+    ''' type, opening balance and its date.
     ''' </summary>
     Public Sub CreateLedgerTemplate(ByVal path As String)
         Common.SaveDataTableAsExcelFile(GetLedgerDatatable(), path)
@@ -1602,7 +1603,7 @@ Public Class ExportToExcel
             Dim dt As DataTable
             ' The column alias is enclosed in single quotes, so Common.UserSQLConstants.NAME
             ' must not itself contain a single quote.
-            SqlStmt.Append("select Lm_Name as '" & Common.UserSQLConstants.NAME & "' from S_MST_LEDGER ")
+            SqlStmt.Append("select s.Lm_Name as '" & Common.UserSQLConstants.NAME & "', g.Name as 'Group', NULL as 'Bank', l.CreditAccCode as 'Account Code', l.CreditAccholder as 'Account Holder', l.CreditAccName as 'Account Name', l.IFSCode as 'IFS Code', l.Narration as 'Narration', g.Name as 'Under', l.BalanceType as 'Balance Type', l.OpeningBalance as 'Opening Balance', l.MajorOBEDate as 'Opening Date' from S_MST_LEDGER s join LEDGER l on l.ID = s.MNUMBER left join [Group] g on g.GroupID = l.ParentID ")
             dt = CompanyConnect.getDataTable(SqlStmt.ToString)
             Return dt
         Catch ex As Exception

@@ -31,8 +31,8 @@ Partial Public Class frmAddress
 
 		' Call Windows Form Desinger Code
 		Me.InitializeComponent()
-		Me.Address = TypeFactory.CreateType(Of ILedgerAddressDetail)()
 		Me.ledger = owner
+		Me.Address = NewAddress()
 
 	End Sub
 #End Region
@@ -117,6 +117,12 @@ Partial Public Class frmAddress
 
        End Sub
 
+       ''' <summary>A blank address of the ledger the screen was opened for (its LedgerID), or a free one.</summary>
+       Private Function NewAddress() As ILedgerAddressDetail
+           If ledger IsNot Nothing Then Return ledger.CreateAddressDetailsRow()
+           Return TypeFactory.CreateType(Of ILedgerAddressDetail)()
+       End Function
+
        Public Sub CancelEntry() Implements IDataEntry.CancelEntry
 
        End Sub
@@ -135,7 +141,7 @@ Partial Public Class frmAddress
            Call clearCard()
 
            ' fill in the detail creating a new ledger object 
-           Me.Address = TypeFactory.CreateType(Of ILedgerAddressDetail)()
+           Me.Address = NewAddress()
 
            'call the bind functionality for the address
            Me.BindFields(Address)
@@ -583,14 +589,14 @@ Partial Public Class frmAddress
        Private Sub txtCity_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCity.TextChanged
            Me.lblCardCity.Show()
            If Not String.IsNullOrEmpty(Me.txtCity.Text) Then
-               Me.lblCardCity.Text = lblCardCity.Text.Trim & ", " & Me.txtCity.Text
+               Me.lblCardCity.Text = Me.txtCity.Text
            End If
        End Sub
 
        Private Sub txtCountry_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCountry.TextChanged
            Me.lblCardCountry.Show()
            If Not String.IsNullOrEmpty((Me.txtCountry.Text)) Then
-               Me.lblCardCountry.Text = lblCardCountry.Text.Trim & ", " & Me.txtCountry.Text
+               Me.lblCardCountry.Text = Me.txtCountry.Text
            End If
        End Sub
 

@@ -164,6 +164,8 @@ Public Class frmImportFromExcel
             Exit Sub
         End Try
         Dim bRetVal As Boolean = False 'assume a temp value of false till the process completes
+        ' A row the import refuses (a required cell left empty) is told with the import's own message.
+        Try
         ' The Case strings must match the combo text from PopulateEntities exactly. Any unmatched
         ' name goes to PopulateImportDataTable.
         Select Case Me.cmbEntity.Text() 'the select case block consists of various importing entities
@@ -195,6 +197,11 @@ Public Class frmImportFromExcel
                     Exit Sub
                 End If
         End Select
+        Catch ex As ConstraintException
+            MessageBox.Show(ex.Message, "Inventory", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            pBar.EditValue = 0
+            Exit Sub
+        End Try
         MessageBox.Show("Import Completed!", "Inventory", MessageBoxButtons.OK, MessageBoxIcon.Information) 'popup message to user after import successfull operation
         ' The bar is forced to 100 on success whatever the increments added up to.
         pBar.EditValue = 100 'set the progress bar to 100 %

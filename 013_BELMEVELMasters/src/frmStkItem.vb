@@ -616,6 +616,7 @@ Partial Public Class frmStkItem
             f.HasBatch = True
             f.ExpiryDate = chkExpiryDate.Checked
             f.MfgDate = chkTrackMfgDate.Checked
+            f.BeforeLoad()
             f.ShowDialog(Me)
         End If
         If chkTrackSerialNumbers.Checked Then ShowSerialNoDetails()
@@ -1013,6 +1014,9 @@ Partial Public Class frmStkItem
         ID = 0
         For Each box As Control In New Control() {txtName, txtPartNo, txtDesc, txtRemarks, txtQuantity, txtOpRate, txtRateValue, txtMRP}
             box.Text = ""
+        Next
+        For Each tick As CheckBox In New CheckBox() {chkMaintainBatch, chkExpiryDate, chkTrackMfgDate, chkBoM, chkSetStdRate, chkSpecifyDefaultLedgers, chkTrackSerialNumbers}
+            tick.Checked = False
         Next
         For Each list As ComboBox In New ComboBox() {cmbUnits, cmbAltUnit, cmbUnder, cmbCategory}
             ' A bound list clears only on the second -1 after a choice (the first leaves the first entry).

@@ -914,6 +914,7 @@ Partial Public Class frmTestLedger
         For Each r As DataRow In New DBMisc().GetDataTableSQL("SELECT Name FROM AliasLedger WHERE LedgerID = @p0 ORDER BY ID", oLedger.ID).Rows
             grdAlias.Rows.Add(r("Name"))
         Next
+        FillAddressDetails()
     End Sub
 
     Private Sub setStateOfActivateInterestCalculation()
@@ -1721,17 +1722,23 @@ Partial Public Class frmTestLedger
     End Sub
 
     Private Sub FillAddressDetails()
-
-
+        FillAddressDetails(cboBillingAddress)
+        FillAddressDetails(cboShippingAddress)
+        FillAddressDetails(cboStatementAddress)
     End Sub
 
+    ''' <summary>Lists the ledger's addresses (their names) in an address box, the first one shown.</summary>
     Private Sub FillAddressDetails(ByVal cbo As BELMEVEL.UI.Controls.AutoCompleteCombo)
-
-
+        cbo.Items.Clear()
+        For Each r As DataRow In New DBMisc().GetDataTableSQL("SELECT AddressName FROM LedgerAddressDetail WHERE LedgerID = @p0 ORDER BY LedgerAddressDetailID", RDo.Ledger.ID).Rows
+            cbo.Items.Add(CStr(If(IsDBNull(r("AddressName")), "", r("AddressName"))))
+        Next
+        If cbo.Items.Count > 0 Then cbo.SelectedIndex = 0
     End Sub
 
     Public Sub ShowAddress(Optional ByVal ModeCA As eSaveModeType = eSaveModeType.eCreate, Optional ByVal ID As Integer = 0)
         Call New frmAddress(RDo.Ledger).ShowDialog(Me)
+        FillAddressDetails()
 
     End Sub
 

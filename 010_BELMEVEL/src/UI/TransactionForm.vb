@@ -17,6 +17,16 @@ Namespace UI
         Public Sub New()
             Text = "Transactions"
             Controls.Add(lvVouchers)
+            FillVouchers()
+        End Sub
+
+        ''' <summary>The gallery is read again each time it comes up, so a voucher type made since is listed.</summary>
+        Private Sub TransactionForm_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Activated
+            FillVouchers()
+        End Sub
+
+        Private Sub FillVouchers()
+            lvVouchers.Items.Clear()
             For Each row As DataRow In New DBHelper().GetDataTable("VoucherType").Rows
                 lvVouchers.Items.Add(New ListViewItem(CStr(row("Name"))) With {.Tag = row("VoucherType_Id")})
             Next
