@@ -850,6 +850,8 @@ Partial Public Class frmTestLedger
             End If
         End If
         ledger.Name = txtName.Text
+        ' The group is the one whose name the Under box shows (typed, or picked after typing).
+        If cmbGroups.Text <> "" Then cmbGroups.SelectedIndex = cmbGroups.FindStringExact(cmbGroups.Text)
         If cmbGroups.SelectedValue IsNot Nothing Then ledger.ParentID = CInt(cmbGroups.SelectedValue)
         ledger.OpBalance = CDec(Val(txtOpBal.Text))
         ledger.Credit = cmbDrCr.Text = "Cr"

@@ -58,7 +58,7 @@ Public Class AutoCompleteCombo
 
     ''' <summary>A name typed in full chooses its entry, as picking it from the list does.</summary>
     Private Sub AutoCompleteCombo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        If ContainsFocus Then DoAutoComplete()
+        If Focused Then DoAutoComplete()
     End Sub
 
     Private Sub AutoCompleteCombo_ProcessTabKey(ByVal forward As Boolean)
