@@ -20,11 +20,6 @@ Namespace UI
             FillVouchers()
         End Sub
 
-        ''' <summary>The gallery is read again each time it comes up, so a voucher type made since is listed.</summary>
-        Private Sub TransactionForm_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Activated
-            FillVouchers()
-        End Sub
-
         Private Sub FillVouchers()
             lvVouchers.Items.Clear()
             For Each row As DataRow In New DBHelper().GetDataTable("VoucherType").Rows
@@ -70,7 +65,8 @@ Namespace UI
 
         Public Shared Property DefInstance() As TransactionForm
             Get
-                If m_DefInstance Is Nothing OrElse m_DefInstance.IsDisposed Then m_DefInstance = New TransactionForm
+                ' The gallery is read again each time it is asked for (Alt+T), so a voucher type made since is listed.
+                If m_DefInstance Is Nothing OrElse m_DefInstance.IsDisposed Then m_DefInstance = New TransactionForm Else m_DefInstance.FillVouchers()
                 Return m_DefInstance
             End Get
             Set(ByVal value As TransactionForm)
