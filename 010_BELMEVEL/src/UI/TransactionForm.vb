@@ -17,6 +17,11 @@ Namespace UI
         Public Sub New()
             Text = "Transactions"
             Controls.Add(lvVouchers)
+            FillVouchers()
+        End Sub
+
+        Private Sub FillVouchers()
+            lvVouchers.Items.Clear()
             For Each row As DataRow In New DBHelper().GetDataTable("VoucherType").Rows
                 lvVouchers.Items.Add(New ListViewItem(CStr(row("Name"))) With {.Tag = row("VoucherType_Id")})
             Next
@@ -60,7 +65,8 @@ Namespace UI
 
         Public Shared Property DefInstance() As TransactionForm
             Get
-                If m_DefInstance Is Nothing OrElse m_DefInstance.IsDisposed Then m_DefInstance = New TransactionForm
+                ' The gallery is read again each time it is asked for (Alt+T), so a voucher type made since is listed.
+                If m_DefInstance Is Nothing OrElse m_DefInstance.IsDisposed Then m_DefInstance = New TransactionForm Else m_DefInstance.FillVouchers()
                 Return m_DefInstance
             End Get
             Set(ByVal value As TransactionForm)
