@@ -111,7 +111,7 @@ Imports BELMEVEL.Reports.DoubleEntry
         Dim root As Func(Of Object, DataRow) = Function(id) groups.Select("GroupID = " & CInt(id)).FirstOrDefault()
         Dim dt As DataTable = New DBMisc().GetDataTableSQL(
             "SELECT l.ParentID, l.Name, SUM(CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END) AS Amount " &
-            "FROM AccountingAllocations a INNER JOIN Vouchers v ON v.VouchersID = a.VouchersID INNER JOIN LEDGER l ON l.ID = a.LedgerID " &
+            "FROM AccountingAllocationsWithOpening a INNER JOIN VouchersWithOpening v ON v.VouchersID = a.VouchersID INNER JOIN LEDGER l ON l.ID = a.LedgerID " &
             "WHERE v.IsCancelled = 0 AND v.IsOptional = 0 AND v.VoucherDate <= @p0 GROUP BY l.ParentID, l.Name ORDER BY l.Name", options.EndDate)
         For Each r As DataRow In dt.Rows
             Dim g As DataRow = root(r("ParentID"))

@@ -88,9 +88,9 @@ Imports BELMEVEL.Reports.DoubleEntry
         Return String.Join(",", ledgers.Select().Select(Function(l) CInt(l("ID"))).DefaultIfEmpty(-1))
     End Function
 
-    ''' <summary>The balance of the cash and bank ledgers (debit positive) on the vouchers dated before before.</summary>
+    ''' <summary>The balance of the cash and bank ledgers (debit positive) on the vouchers dated before before, with their opening balances.</summary>
     Public Shared Function GetCashBankBalance(ByVal before As Date) As Decimal
-        Return CheckNullDecimal(New DBMisc().ExecuteQueryReturnField("SELECT SUM(CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END) FROM AccountingAllocations a INNER JOIN Vouchers v ON v.VouchersID = a.VouchersID " &
+        Return CheckNullDecimal(New DBMisc().ExecuteQueryReturnField("SELECT SUM(CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END) FROM AccountingAllocationsWithOpening a INNER JOIN VouchersWithOpening v ON v.VouchersID = a.VouchersID " &
             "WHERE v.IsCancelled = 0 AND v.IsOptional = 0 AND v.VoucherDate < @p0 AND a.LedgerID IN (" & GetCashBankLedgers() & ")", before))
     End Function
 

@@ -188,7 +188,7 @@ Imports ADODB
         Dim dt As System.Data.DataTable = New DBMisc().GetDataTableSQL(
             "SELECT l.ParentID, l.Name, SUM(CASE WHEN v.VoucherDate < @p0 THEN (CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END) ELSE 0 END) AS Opening, " &
             "SUM(CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END) AS Closing " &
-            "FROM AccountingAllocations a INNER JOIN Vouchers v ON v.VouchersID = a.VouchersID INNER JOIN LEDGER l ON l.ID = a.LedgerID " &
+            "FROM AccountingAllocationsWithOpening a INNER JOIN VouchersWithOpening v ON v.VouchersID = a.VouchersID INNER JOIN LEDGER l ON l.ID = a.LedgerID " &
             "WHERE v.IsCancelled = 0 AND v.IsOptional = 0 AND v.VoucherDate <= @p1 GROUP BY l.ParentID, l.Name ORDER BY l.Name", DisplayOptions.StartDate, DisplayOptions.EndDate)
         For Each r As System.Data.DataRow In dt.Rows
             Dim g As System.Data.DataRow = groups.Select("GroupID = " & CInt(r("ParentID"))).FirstOrDefault()

@@ -2,7 +2,8 @@ Imports BELMEVEL.Reports.Collection.TrialBalance
 
 ''' <summary>
 ''' The trial balance's data: one Row per ledger with accounting lines on vouchers (not cancelled,
-''' not optional) dated up to the options' EndDate, by name: opening (before StartDate), the
+''' not optional) dated up to the options' EndDate, by name: opening (before StartDate, with the ledger's
+''' own opening balance), the
 ''' period's transactions and the closing balance on its debit or credit side; the MainRow totals.
 ''' </summary>
 Public Class TrialBalanceData
@@ -23,7 +24,7 @@ Public Class TrialBalanceData
             "SUM(CASE WHEN v.VoucherDate < @p0 AND a.DeemedPositive = 0 THEN a.Amount ELSE 0 END) AS OpeningCr, " &
             "SUM(CASE WHEN v.VoucherDate >= @p0 AND a.DeemedPositive = 1 THEN a.Amount ELSE 0 END) AS TransactionDr, " &
             "SUM(CASE WHEN v.VoucherDate >= @p0 AND a.DeemedPositive = 0 THEN a.Amount ELSE 0 END) AS TransactionCr " &
-            "FROM AccountingAllocations a INNER JOIN Vouchers v ON v.VouchersID = a.VouchersID INNER JOIN LEDGER l ON l.ID = a.LedgerID " &
+            "FROM AccountingAllocationsWithOpening a INNER JOIN VouchersWithOpening v ON v.VouchersID = a.VouchersID INNER JOIN LEDGER l ON l.ID = a.LedgerID " &
             "WHERE v.IsCancelled = 0 AND v.IsOptional = 0 AND v.VoucherDate <= @p1 GROUP BY l.ID, l.Name ORDER BY l.Name",
             o.StartDate, o.EndDate)
         For Each r As DataRow In dt.Rows

@@ -63,7 +63,7 @@ Public Class frmLedgerMonthlySummary
     ''' positive), and the period's totals below.
     ''' </summary>
     Private Sub ShowGrid()
-        Const where As String = "FROM AccountingAllocations a INNER JOIN Vouchers v ON v.VouchersID = a.VouchersID INNER JOIN LEDGER l ON l.ID = a.LedgerID LEFT JOIN [Group] g ON g.GroupID = l.ParentID " &
+        Const where As String = "FROM AccountingAllocationsWithOpening a INNER JOIN VouchersWithOpening v ON v.VouchersID = a.VouchersID INNER JOIN LEDGER l ON l.ID = a.LedgerID LEFT JOIN [Group] g ON g.GroupID = l.ParentID " &
             "WHERE v.IsCancelled = 0 AND v.IsOptional = 0 AND (l.Name = @p0 OR g.Name = @p0 OR g.ParentID IN (SELECT GroupID FROM [Group] WHERE Name = @p0)) "
         Dim db As New DBMisc()
         Dim closing As Decimal = CDec(db.ExecuteQueryReturnField("SELECT ISNULL(SUM(CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END), 0) " & where & "AND v.VoucherDate < @p1", DisplayOptions.LedgerName, DisplayOptions.StartDate))

@@ -180,7 +180,7 @@ Public Class frmRatioAnalysis
         Dim dt As DataTable = New DBMisc().GetDataTableSQL(
             "SELECT l.ParentID, SUM(CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END) AS Closing, " &
             "SUM(CASE WHEN v.VoucherDate >= @p0 THEN (CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END) ELSE 0 END) AS Period " &
-            "FROM AccountingAllocations a INNER JOIN Vouchers v ON v.VouchersID = a.VouchersID INNER JOIN LEDGER l ON l.ID = a.LedgerID " &
+            "FROM AccountingAllocationsWithOpening a INNER JOIN VouchersWithOpening v ON v.VouchersID = a.VouchersID INNER JOIN LEDGER l ON l.ID = a.LedgerID " &
             "WHERE v.IsCancelled = 0 AND v.IsOptional = 0 AND v.VoucherDate <= @p1 GROUP BY l.ParentID", DisplayOptions.StartDate, DisplayOptions.EndDate)
         For Each r As DataRow In dt.Rows
             Dim g As DataRow = groups.Select("GroupID = " & CInt(r("ParentID"))).FirstOrDefault()

@@ -157,11 +157,17 @@ Public Class ReportsR1Tests
 
     <Fact>
     Public Sub R12TrialBalanceF12ChangesTheDateItIsDrawnUpTo()
-        WithMain(Sub(main)
-                     Dim report As Form = Open("TrialBalance")
-                     Assert.Equal(70000D, Grid(report, "grdGT").Float(0, 2))
-                     Customize(main, Sub(dlg) Period(dlg, New Date(2025, 4, 1), New Date(2025, 12, 31)))
-                     Assert.Equal(New String() {"Capital 0 50000", "Cash 50000 0"}, Rows(Grid(report, "grd"), 1, 2, 3))
-                 End Sub)
+        ' The ledgers' opening balances as the ledger screen keeps them: Cash 1000 Dr, Capital 1000 Cr (BalanceType 1).
+        db.Execute("ReportCo", "UPDATE LEDGER SET OpeningBalance = 1000, BalanceType = CASE WHEN Name = 'Capital' THEN 1 ELSE 0 END WHERE Name IN ('Cash', 'Capital')")
+        Try
+            WithMain(Sub(main)
+                         Dim report As Form = Open("TrialBalance")
+                         Assert.Equal(71000D, Grid(report, "grdGT").Float(0, 2))
+                         Customize(main, Sub(dlg) Period(dlg, New Date(2025, 4, 1), New Date(2025, 12, 31)))
+                         Assert.Equal(New String() {"Capital 0 51000", "Cash 51000 0"}, Rows(Grid(report, "grd"), 1, 2, 3))
+                     End Sub)
+        Finally
+            db.Execute("ReportCo", "UPDATE LEDGER SET OpeningBalance = NULL, BalanceType = NULL")
+        End Try
     End Sub
 End Class

@@ -1861,3 +1861,12 @@ FROM NEWSTOCKITEMORDER o LEFT JOIN tblStockItem s ON s.ID = o.StockItemID
 WHERE @AllWIP = 0 OR o.Status = 2
 ORDER BY o.OrderNumber
 GO
+-- i26: the ledgers' opening balances (typed on the ledger screen: LEDGER.OpeningBalance, BalanceType 1 = Cr) as one line per ledger
+-- on a voucher of its own (VouchersID = -the ledger's ID) dated before the books begin, beside the vouchers' lines; read by 001's
+-- trial balance, balance sheet, ratio analysis, fund flow (and monthly fund flow), receipts & payments and ledger monthly summary.
+CREATE VIEW AccountingAllocationsWithOpening AS SELECT VouchersID, LedgerID, Amount, DeemedPositive FROM AccountingAllocations
+UNION ALL SELECT -ID, ID, OpeningBalance, CASE WHEN BalanceType = 1 THEN 0 ELSE 1 END FROM LEDGER WHERE OpeningBalance <> 0
+GO
+CREATE VIEW VouchersWithOpening AS SELECT VouchersID, VoucherDate, IsCancelled, IsOptional FROM Vouchers
+UNION ALL SELECT -ID, CAST('1900-01-01' AS datetime), 0, 0 FROM LEDGER WHERE OpeningBalance <> 0
+GO
