@@ -51,7 +51,7 @@ Public Class DepreciationData
         dt.Columns.Add(New DataColumn("DpSubtractions", GetType(Decimal)))
         dt.Columns.Add(New DataColumn("DpClbalAmount", GetType(Decimal)))
 
-        ' The form computes its own net closing value and does not read the Net columns.
+        ' The net (written-down) values the form shows last.
         dt.Columns.Add(New DataColumn("NetOpbalAmount", GetType(Decimal)))
 
 

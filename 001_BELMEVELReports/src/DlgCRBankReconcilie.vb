@@ -53,18 +53,18 @@ Partial Public Class DlgCRBankReconcilie
     Public Sub UpdateReportParameters() Implements IReportCustomizeDialog.UpdateReportParameters
         Me.DisplayOptions.ShowNarration = ChkNarration.Checked
         Me.DisplayOptions.Reconcilie = ChkReconcilie.Checked
-        Me.DisplayOptions.DayBookAccKey = CStr(Me.CboLedger.SelectedValue)
+        Me.DisplayOptions.DayBookAccKey = CStr(CType(Me.CboLedger.SelectedItem, BELMEVEL.UI.Controls.AcKeyTextPair)?.Key)
         ' For any ledger but the first, both flags come from Enabled, which
         ' CboLedger_SelectedIndexChanged sets False, so both are saved as False; the assignments
         ' above only stand for the first ledger.
         If Me.CboLedger.SelectedIndex = 0 Then
             Me.DisplayOptions.ShowNarration = ChkNarration.Checked
             Me.DisplayOptions.Reconcilie = ChkReconcilie.Checked
-            Me.DisplayOptions.DayBookAccKey = CStr(Me.CboLedger.SelectedValue)
+            Me.DisplayOptions.DayBookAccKey = CStr(CType(Me.CboLedger.SelectedItem, BELMEVEL.UI.Controls.AcKeyTextPair)?.Key)
         Else
             Me.DisplayOptions.ShowNarration = ChkNarration.Enabled
             Me.DisplayOptions.Reconcilie = ChkReconcilie.Enabled
-            Me.DisplayOptions.DayBookAccKey = CStr(Me.CboLedger.SelectedValue)
+            Me.DisplayOptions.DayBookAccKey = CStr(CType(Me.CboLedger.SelectedItem, BELMEVEL.UI.Controls.AcKeyTextPair)?.Key)
         End If
     End Sub
 #End Region
@@ -78,18 +78,10 @@ Partial Public Class DlgCRBankReconcilie
 
     '<PURPOSE>   Fill the Ledname combo with the Ledger names
     Private Sub FillLedgerCombo()
-        Dim strQueryValue As String
-
         Dim dsLedger As New DataSet()
-        ' Each key is the text at positions 11 to 20 of bsi_key minus bsi_unique_key*100000000000,
-        ' plus '.' and bsi_unique_key. Income and Expenses groups are joined on that derived key,
-        ' other groups on bsi_group_key; rows with bsi_unique_key 10 are left out.
-        strQueryValue = "select substring(cast(a.bsi_key-(a.bsi_unique_key*100000000000) As char(20)),11,10) as groupkey ,b.groupname," & _
-                        "substring(cast(a.bsi_key-(a.bsi_unique_key*100000000000) As char(20)),11,10)+'.'+ convert(Varchar(50),a.bsi_name)As name" & _
-                        ",substring(cast(bsi_key-(bsi_unique_key*100000000000) As char(20)),11,10)+'.'+cast(bsi_unique_key as integer) as bsikey  from bs_is_a_c as a inner join bs_is as b on (a.bsi_group_key = b.bsikey)  and b.groupname not in('Income','Expenses') where (not a.bsi_key like '%') and a.bsi_unique_key <> 10  union all select substring(cast(a.bsi_key-(a.bsi_unique_key*100000000000) As char(20)),11,10) as groupkey ,b.groupname,convert(Varchar(100),cast((substring(cast(a.bsi_key-(a.bsi_unique_key*100000000000) As char(20)),11,10)+'.'+ convert(Varchar(50),a.bsi_name)) as Varchar(50))+cast(space(20) as Varchar(20))+substring(cast(a.bsi_key-(a.bsi_unique_key*100000000000) As char(20)),11,20)) As name ,substring(cast(bsi_key-(bsi_unique_key*100000000000) As char(20)),11,10)+'.'+cast(a.bsi_unique_key as integer) as bsikey  from bs_is as b inner join bs_is_a_c as a on  substring(cast(b.bsikey-(b.unique_key*100000000000) As char(20)),11,10)+'.'+cast(b.unique_key as integer)=substring(cast(a.bsi_group_key-(a.bsi_unique_key*100000000000) As char(20)),11,10)+'.'+cast(a.bsi_unique_key as integer)  where groupname in('Income','Expenses') and a.bsi_unique_key <> 10  order by cast(bsikey as decimal(20,10))"
-        dsLedger = Commonfunctions.SelectDataInDataSet(strQueryValue)
-        ' Tables(0) is read without a check, so the call must return at least one table even when
-        ' it has no rows.
+        ' The bank ledgers (the Bank Accounts group's), keyed by their ID: the report reads DayBookAccKey as the
+        ' ledger's ID. (The chart-of-accounts query over bs_is_a_c returned no row: its "not bsi_key like '%'" holds for none.)
+        dsLedger.Tables.Add(New DBMisc().GetDataTableSQL("SELECT l.ID AS bsikey, l.Name AS name FROM LEDGER l INNER JOIN [Group] g ON g.GroupID = l.ParentID WHERE g.Name = @p0 ORDER BY l.Name", "Bank Accounts"))
         If dsLedger.Tables(0).Rows.Count > 0 Then
             dtLedger = dsLedger.Tables(0)
         End If

@@ -65,13 +65,27 @@ Imports GridExtensions
         End If
         ' Refilling the sorting list also resets its selection to the first item.
         FillSortingCombo()
+        FillLedgerCombo()
+        Me.CboLedgerName.SelectedIndex = Me.CboLedgerName.FindStringExact(If(Me.DisplayOptions.LedgerID <> 0, Me.DisplayOptions.LedgerName, Me.DisplayOptions.GroupName))
+    End Sub
+
+    ''' <summary>The debtors' and creditors' groups (their ledgers' bills: receivable, payable) and the ledgers kept bill by bill.</summary>
+    Private Sub FillLedgerCombo()
+        Me.CboLedgerName.Populate(New DBMisc().GetDataTableSQL("SELECT GroupID AS ID, Name, 'Group' AS Kind FROM [Group] WHERE Name IN (@p0, @p1) UNION ALL SELECT ID, Name, 'Ledger' FROM LEDGER WHERE IsBillwiseOn = 1 ORDER BY 3, 2", SQL.Group.DEBTORS, SQL.Group.CREDITORS), 0)
     End Sub
 
     ''' <summary>
-    ''' Replaces lstDurationRanges with the rows currently in the grid.
+    ''' Replaces lstDurationRanges with the rows currently in the grid; the ledger or group chosen.
     ''' </summary>
     Public Sub UpdateReportParameters() Implements IReportCustomizeDialog.UpdateReportParameters
         Me.DisplayOptions.lstDurationRanges = m_ObjControlFunctions.ConvertGridToAgeingArray(grd, False)
+        ' The ledger chosen (its bills), or the group (its ledgers' bills: Sundry Creditors gives the bills payable).
+        If Me.CboLedgerName.SelectedIndex >= 0 Then
+            Dim isGroup As Boolean = Me.CboLedgerName.ItemDescription = "Group"
+            Me.DisplayOptions.LedgerID = If(isGroup, 0, Me.CboLedgerName.ItemDataLong)
+            Me.DisplayOptions.LedgerName = If(isGroup, "", Me.CboLedgerName.Text)
+            If isGroup Then Me.DisplayOptions.GroupID = Me.CboLedgerName.ItemDataLong : Me.DisplayOptions.GroupName = Me.CboLedgerName.Text
+        End If
     End Sub
 
 

@@ -84,36 +84,36 @@ Partial Public Class DlgCRCCMontlySummary
         Me.chkCloseBal.CheckAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.chkCloseBal.Location = New System.Drawing.Point(171, 185)
         Me.chkCloseBal.Name = "chkCloseBal"
-        Me.chkCloseBal.Size = New System.Drawing.Size(16, 14)
+        Me.chkCloseBal.Size = New System.Drawing.Size(192, 18)
         Me.chkCloseBal.TabIndex = 31
-        Me.chkCloseBal.Text = ""
+        Me.chkCloseBal.Text = "Show Closing Balance"
         '
         'chkNettTrans
         '
         Me.chkNettTrans.CheckAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.chkNettTrans.Location = New System.Drawing.Point(171, 158)
         Me.chkNettTrans.Name = "chkNettTrans"
-        Me.chkNettTrans.Size = New System.Drawing.Size(16, 14)
+        Me.chkNettTrans.Size = New System.Drawing.Size(192, 18)
         Me.chkNettTrans.TabIndex = 30
-        Me.chkNettTrans.Text = ""
+        Me.chkNettTrans.Text = "Show Nett Transactions"
         '
         'chkAverage
         '
         Me.chkAverage.CheckAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.chkAverage.Location = New System.Drawing.Point(171, 284)
         Me.chkAverage.Name = "chkAverage"
-        Me.chkAverage.Size = New System.Drawing.Size(16, 14)
+        Me.chkAverage.Size = New System.Drawing.Size(192, 18)
         Me.chkAverage.TabIndex = 34
-        Me.chkAverage.Text = ""
+        Me.chkAverage.Text = "Show Average"
         '
         'chkPercent
         '
         Me.chkPercent.CheckAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.chkPercent.Location = New System.Drawing.Point(171, 309)
         Me.chkPercent.Name = "chkPercent"
-        Me.chkPercent.Size = New System.Drawing.Size(16, 14)
+        Me.chkPercent.Size = New System.Drawing.Size(192, 18)
         Me.chkPercent.TabIndex = 35
-        Me.chkPercent.Text = ""
+        Me.chkPercent.Text = "Show Percentages"
         '
         'CboCostCentre
         '
@@ -125,7 +125,7 @@ Partial Public Class DlgCRCCMontlySummary
         Me.CboCostCentre.Name = "CboCostCentre"
         Me.CboCostCentre.Size = New System.Drawing.Size(192, 20)
         Me.CboCostCentre.TabIndex = 33
-        Me.CboCostCentre.Text = "AutoCompleteCombo2"
+        Me.CboCostCentre.Text = ""
         '
         'cboPeriodicity
         '
@@ -137,7 +137,7 @@ Partial Public Class DlgCRCCMontlySummary
         Me.cboPeriodicity.Name = "cboPeriodicity"
         Me.cboPeriodicity.Size = New System.Drawing.Size(192, 20)
         Me.cboPeriodicity.TabIndex = 17
-        Me.cboPeriodicity.Text = "AutoCompleteCombo1"
+        Me.cboPeriodicity.Text = ""
         '
         'Label1
         '

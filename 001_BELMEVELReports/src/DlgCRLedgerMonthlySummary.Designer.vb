@@ -169,7 +169,6 @@ Partial Class DlgCRLedgerMonthlySummary
     '
     'CboLedgerName
     '
-    Me.CboLedgerName.Enabled = False
     Me.CboLedgerName.Items.AddRange(New Object() {"a", "b", "c"})
     Me.CboLedgerName.Location = New System.Drawing.Point(107, 10)
     Me.CboLedgerName.Name = "CboLedgerName"

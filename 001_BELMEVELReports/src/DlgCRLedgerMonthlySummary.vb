@@ -78,11 +78,12 @@ Public Class DlgCRLedgerMonthlySummary
   End Sub
 
   Private Sub FillLedgerCombo()
-    ' Lists the groups under BANK and under CASH as one UNION, with Group_Name as both shown text
-    ' and value.
+    ' Lists the groups under BANK and under CASH and the ledgers of those two groups as one UNION, with
+    ' Group_Name as both shown text and value.
     Common.BELMEVEL_Combo(CboLedgerName, _
         SQLString.SelectGroup & SQL.DoubleQ(SQL.Group.BANK) & _
-        SQLString.UNION & SQLString.SelectGroup & SQL.DoubleQ(SQL.Group.CASH), _
+        SQLString.UNION & SQLString.SelectGroup & SQL.DoubleQ(SQL.Group.CASH) & _
+        SQLString.UNION & SQLString.SelectLedger & SQLString.WhereLikeGroup & SQL.DoubleQ(SQL.Group.BANK) & " OR" & SQLString.WhereLikeGroup & SQL.DoubleQ(SQL.Group.CASH), _
         "Group_Name", "Group_name", False)
   End Sub
 

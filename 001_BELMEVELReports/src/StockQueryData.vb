@@ -40,9 +40,10 @@ Public Class StockQueryData
 		Dim db As New DBMisc
 		If DisplayOptions.StockItemID = 0 AndAlso Not String.IsNullOrEmpty(DisplayOptions.StockItemName) Then DisplayOptions.StockItemID = CInt(If(db.ExecuteQueryReturnField("SELECT ID FROM tblStockItem WHERE Name = @p0", DisplayOptions.StockItemName), 0))
 		If DisplayOptions.StockItemID = 0 Then DisplayOptions.StockItemID = CInt(If(db.ExecuteQueryReturnField("SELECT ID FROM tblStockItem ORDER BY Name"), 0))
-		Dim item As DataRow = db.GetDataTableSQL("SELECT Name, Partnumber, Remarks FROM tblStockItem WHERE ID = @p0", DisplayOptions.StockItemID).Select().FirstOrDefault()
+		' Its group: the one the item screen gives it (Parentgroupid), else the one the Excel import names, else Primary (as the group analysis reads it).
+		Dim item As DataRow = db.GetDataTableSQL("SELECT s.Name, s.Partnumber, s.Remarks, COALESCE(g.Name, s.StockGroupName) AS Under FROM tblStockItem s LEFT JOIN StockGroup g ON g.StockGroupID = s.Parentgroupid WHERE s.ID = @p0", DisplayOptions.StockItemID).Select().FirstOrDefault()
 		If item Is Nothing Then Return Nothing
-		Dim row As New Collection.StockQuery.StockQueryRow With {.VoucherId = DisplayOptions.StockItemID, .Name = item("Name").ToString(), .PartNo = item("Partnumber").ToString(), .Group = "Primary"}
+		Dim row As New Collection.StockQuery.StockQueryRow With {.VoucherId = DisplayOptions.StockItemID, .Name = item("Name").ToString(), .PartNo = item("Partnumber").ToString(), .Group = If(IsDBNull(item("Under")) OrElse item("Under").ToString() = "", "Primary", item("Under").ToString())}
 		If DisplayOptions.ShowRemarks Then row.Remarks = item("Remarks").ToString()
 		DisplayOptions.StockItemName = row.Name
 		GetClosingStock(row, StockValuation.eValuationMethod.AverageCost, DisplayOptions.EndDate, DisplayOptions.StockItemID)

@@ -49,7 +49,7 @@ Partial Class frmBankReconcilation
         Me.cmdSave.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
         Me.cmdSave.ForeColor = System.Drawing.SystemColors.ControlText
         Me.cmdSave.Image = Nothing
-        Me.cmdSave.Location = New System.Drawing.Point(189, 72)
+        Me.cmdSave.Location = New System.Drawing.Point(4, 3)
         Me.cmdSave.Name = "cmdSave"
         Me.cmdSave.OnLostFocusButtonColor = System.Drawing.SystemColors.Control
         Me.cmdSave.OnMouseEnterBoderColor = System.Drawing.SystemColors.Control
@@ -71,18 +71,18 @@ Partial Class frmBankReconcilation
         Me.GridControl1.EnableContextMenu = True
         Me.GridControl1.FormGuid = Nothing
         Me.GridControl1.GridVisualStyles = Syncfusion.Windows.Forms.GridVisualStyles.Office2007Blue
-        Me.GridControl1.Location = New System.Drawing.Point(448, 72)
+        Me.GridControl1.Anchor = CType(System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
+        Me.GridControl1.Location = New System.Drawing.Point(0, 30)
         Me.GridControl1.Name = "GridControl1"
         Me.GridControl1.ParentForm = Nothing
         Me.GridControl1.SetActiveRow = True
         Me.GridControl1.SetShortCutKeyAsGlobal = False
         Me.GridControl1.ShortCutKeysEnabled = False
         Me.GridControl1.ShowMessageOnDelete = False
-        Me.GridControl1.Size = New System.Drawing.Size(80, 34)
+        Me.GridControl1.Size = New System.Drawing.Size(888, 399)
         Me.GridControl1.TabIndex = 2
         Me.GridControl1.Text = "DataEntryGrid1"
         Me.GridControl1.UserDefinedSettings = ""
-        Me.GridControl1.Visible = False
         '
         'grdGT
         '
@@ -98,14 +98,15 @@ Partial Class frmBankReconcilation
         Me.grdGT.GridHScrollBar.Buttons = New Syncfusion.Windows.Forms.ScrollBarButton(2) {}
         Me.grdGT.GridVScrollBar.Buttons = New Syncfusion.Windows.Forms.ScrollBarButton(1) {}
         Me.grdGT.ItemWidth = 15
-        Me.grdGT.Location = New System.Drawing.Point(21, -2)
+        Me.grdGT.Anchor = CType(System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
+        Me.grdGT.Location = New System.Drawing.Point(0, 429)
         Me.grdGT.Name = "grdGT"
         Me.grdGT.ParentForm = Nothing
         Me.grdGT.SetActiveRow = True
         Me.grdGT.SetShortCutKeyAsGlobal = False
         Me.grdGT.ShortCutKeysEnabled = False
         Me.grdGT.ShowMessageOnDelete = False
-        Me.grdGT.Size = New System.Drawing.Size(820, 22)
+        Me.grdGT.Size = New System.Drawing.Size(888, 24)
         Me.grdGT.TabIndex = 199
         Me.grdGT.Text = "GridControl1"
         Me.grdGT.UserDefinedSettings = ""

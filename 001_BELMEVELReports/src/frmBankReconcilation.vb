@@ -411,7 +411,7 @@ Partial Public Class frmBankReconcilation
     ''' <summary>
     ''' The bank ledger's lines (DayBookAccKey; else the first ledger of the Bank Accounts group) on
     ''' the vouchers of the period, oldest first: the other ledger, cheque number, the amount the bank
-    ''' was debited or credited; StoredOpening becomes the bank's balance before the period.
+    ''' was debited or credited; StoredOpening becomes the bank's balance before the period (with its opening balance).
     ''' </summary>
     Private Function GetBankVouchers() As Collection.DayBook.VoucherData
         Dim db As New DBMisc()
@@ -419,7 +419,7 @@ Partial Public Class frmBankReconcilation
             db.ExecuteQueryReturnField("SELECT TOP 1 l.ID FROM LEDGER l INNER JOIN [Group] g ON g.GroupID = l.ParentID WHERE g.Name = @p0 ORDER BY l.Name", "Bank Accounts"))
         Dim data As New Collection.DayBook.VoucherData With {.VoucherRows = New Collection.DayBook.VoucherRowCollection}
         If ledgerID Is Nothing OrElse IsDBNull(ledgerID) Then Return data
-        StoredOpening = CDec(db.ExecuteQueryReturnField("SELECT ISNULL(SUM(CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END), 0) FROM AccountingAllocations a INNER JOIN Vouchers v ON v.VouchersID = a.VouchersID WHERE v.IsCancelled = 0 AND a.LedgerID = @p0 AND v.VoucherDate < @p1", CInt(ledgerID), DisplayOptions.StartDate))
+        StoredOpening = CDec(db.ExecuteQueryReturnField("SELECT ISNULL(SUM(CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END), 0) FROM AccountingAllocationsWithOpening a INNER JOIN VouchersWithOpening v ON v.VouchersID = a.VouchersID WHERE v.IsCancelled = 0 AND a.LedgerID = @p0 AND v.VoucherDate < @p1", CInt(ledgerID), DisplayOptions.StartDate))
         Dim dt As DataTable = db.GetDataTableSQL(
             "SELECT v.VouchersID, v.VoucherDate, v.EntityType, v.ChequeNumber, a.DeemedPositive, a.Amount, " &
             "(SELECT TOP 1 l.Name FROM AccountingAllocations o INNER JOIN LEDGER l ON l.ID = o.LedgerID WHERE o.VouchersID = v.VouchersID AND o.LedgerID <> a.LedgerID) AS Particulars " &

@@ -117,6 +117,13 @@ Partial Public Class frmDepreciation
             Dim dtSorted As DataTable = ModGeneral.GetSortedDatatable(dt, 0, "LedgerID, LedgerName", dt.Select(" LedgerID<> -1 "))
 
             dStartrow = Me.grd.Rows.Count
+            ' The columns' headings: the asset's figures, its depreciation's, and the net (written-down) values.
+            grd.ColCount = 12
+            Dim headings As String() = {"Particulars", "Rate %", "Opening Balance", "Additions", "Deductions", "Closing Balance",
+                "Depreciation on Opening", "Depreciation on Additions", "Depreciation on Deductions", "Depreciation", "Net Opening", "Net Closing"}
+            For c As Integer = 1 To headings.Length
+                grd(0, c).Text = headings(c - 1)
+            Next
 
             For i As Integer = 0 To dtSorted.Rows.Count - 1
 
@@ -148,14 +155,13 @@ Partial Public Class frmDepreciation
                 grd(grd.Rows.Count - 1, ECOL.LEDGERNAME).Text = desc
                 grd.Item(grd.Rows.Count - 1, ECOL.RATE).Text = Format(rate, "0.00")
 
-                ' The first four amount columns show the dp figures, not the asset amounts,
-                ' and the DP columns repeat them.
-                grd.Item(grd.Rows.Count - 1, ECOL.OPBAL).Text = depopbal
-                grd.Item(grd.Rows.Count - 1, ECOL.ADDITION).Text = depadd
+                ' The first four amount columns show the asset's figures, the DP columns its depreciation's.
+                grd.Item(grd.Rows.Count - 1, ECOL.OPBAL).Text = Format(CDec(dr.Item("OpbalAmount")), "0.00")
+                grd.Item(grd.Rows.Count - 1, ECOL.ADDITION).Text = Format(CDec(dr.Item("Addition")), "0.00")
                 ' Deductions show negated here but unsigned in DPSUBTRACTION, so 250 shows as
                 ' -250 and as 250.
-                grd.Item(grd.Rows.Count - 1, ECOL.SUBTRACTION).Text = descum * -1
-                grd.Item(grd.Rows.Count - 1, ECOL.CLOSINGBAL).Text = declbal
+                grd.Item(grd.Rows.Count - 1, ECOL.SUBTRACTION).Text = Format(CDec(dr.Item("Subtractions")) * -1, "0.00")
+                grd.Item(grd.Rows.Count - 1, ECOL.CLOSINGBAL).Text = Format(CDec(dr.Item("ClbalAmount")), "0.00")
 
 
                 grd.Item(grd.Rows.Count - 1, ECOL.DPCLOSINGBAL).Text = declbal
@@ -164,11 +170,9 @@ Partial Public Class frmDepreciation
                 grd.Item(grd.Rows.Count - 1, ECOL.DPSUBTRACTION).Text = descum
 
 
-                ' Net opening is always shown as zero.
-                grd.Item(grd.Rows.Count - 1, ECOL.NETOPBAL).Text = 0
-                ' Closing plus closing times rate, with the rate used as stored: closing 1000
-                ' at rate 0.15 gives 1150.
-                grd.Item(grd.Rows.Count - 1, ECOL.NETCLOSINGBAL).Text = declbal + (declbal * rate)
+                ' The net (written-down) values: the asset's opening, and its closing less its depreciation.
+                grd.Item(grd.Rows.Count - 1, ECOL.NETOPBAL).Text = Format(CDec(dr.Item("NetOpbalAmount")), "0.00")
+                grd.Item(grd.Rows.Count - 1, ECOL.NETCLOSINGBAL).Text = Format(CDec(dr.Item("NetClbalAmount")), "0.00")
 
             Next
 
@@ -191,16 +195,15 @@ Partial Public Class frmDepreciation
 
 #Region "User Interaction"
     ''' <summary>
-    ''' Opens the ledger report for the row over the same date range. Both handlers here always
-    ''' pass colIndex 0.
+    ''' Opens the voucher details (frmVoucherDetails: the depreciation on each of its vouchers) of
+    ''' the row's ledger, kept in the row's Tag. Both handlers here always pass colIndex 0.
     ''' </summary>
     Private Sub DrillDown(ByVal rowIndex As Integer, ByVal colIndex As Integer)
-        Dim prm As ParamLedger
+        Dim prm As ParamVoucherDetails
 
-        prm = New ParamLedger
+        prm = New ParamVoucherDetails
 
-        prm.LedgerID = grd.Item(rowIndex, colIndex).Tag
-        prm.DateRange = DisplayOptions.DateRange
+        prm.LedgerID = grd.Rows(rowIndex).Tag
         MyBase.DrillDown(prm)
     End Sub
 

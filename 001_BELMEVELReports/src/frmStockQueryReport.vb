@@ -137,9 +137,10 @@ Partial Public Class frmStockQueryReport
 	End Sub
 	''' <summary>
 	''' Builds the customize dialog for the requested tab and redraws the report only if the user
-	''' confirms with OK, so cancelling leaves the grids as they were.
+	''' confirms with OK, so cancelling leaves the grids as they were. F12 opens the report's options
+	''' dialog (DlgCRStockQuery: the stock item), as for every report (BaseReports.ShowCustomize).
 	''' </summary>
-	Private Sub ShowCustomize(ByVal eTab As Global.BELMEVEL.eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements Global.BELMEVEL.ICustomizable.ShowCustomize
+	Private Sub ShowCustomize(ByVal eTab As Global.BELMEVEL.eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing)
 		Dim fDlg As New frmCustomizeSmartReports
 
 		' Custom columns are added before the dialog is shown so that they appear in it when it

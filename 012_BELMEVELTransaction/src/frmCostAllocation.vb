@@ -2,7 +2,7 @@ Imports DRADEREL
 
 ''' <summary>
 ''' The cost centre allocation of a voucher line (ICostAllocation): each cost centre (013's cost
-''' centre master, tblCostCentre) the line's amount goes to, with its share. Accept makes them the
+''' centre master, CostCentre) the line's amount goes to, with its share. Accept makes them the
 ''' line's cost category allocation (Parameters, a ParamCostAllocation, names the line in AA).
 ''' </summary>
 Public Class frmCostAllocation : Inherits XtraBaseDialog : Implements ICostAllocation
@@ -29,7 +29,7 @@ Public Class frmCostAllocation : Inherits XtraBaseDialog : Implements ICostAlloc
 
     ''' <summary>The cost centres (ID, Name).</summary>
     Private Shared Function CostCentres() As DataTable
-        Return New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT ID, Name FROM tblCostCentre ORDER BY Name")
+        Return New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT CostCentreID AS ID, Name FROM CostCentre ORDER BY Name")
     End Function
 
     ''' <summary>Shows the line's ledger and amount and its cost centres, one row each, and an empty row.</summary>

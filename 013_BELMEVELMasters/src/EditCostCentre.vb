@@ -9,14 +9,14 @@ Public Class EditCostCentre
         Return True
     End Function
     Public Function GetData() As System.Data.DataTable Implements IEditMasters.GetData
-        dt = GetDataTable("select * from tblCostCentre")
+        dt = GetDataTable("select * from CostCentre")
         Return dt
     End Function
     Public Sub LayoutData(ByRef GridView1 As DevExpress.XtraGrid.Views.Grid.GridView) Implements IEditMasters.LayoutData
 
     End Sub
     Public Function Save() As Boolean Implements IEditMasters.Save
-        Return SaveRows(dt, "tblCostCentre", "ID")
+        Return SaveRows(dt, "CostCentre", "CostCentreID")
     End Function
     Public Function Title() As String Implements IEditMasters.Title
         Return WindowView.GetWindowNameByFormID(WindowView.GetCurrentForm)

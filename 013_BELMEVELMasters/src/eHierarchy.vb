@@ -22,7 +22,7 @@ Public Class eHierarchy
         {"UNIT", "tblUnitOfMeasurements"},
         {"CURRENCY", "tblCurrency"},
         {"COSTCATEGORY", "tblCostCategory"},
-        {"COSTCENTRE", "tblCostCentre"},
+        {"COSTCENTRE", "CostCentre"},
         {"COSTCENTRECLASS", "CostCentreClass"},
         {"GROUP", "Group"},
         {"GODOWN", "tblGodown"},

@@ -277,7 +277,7 @@ Public Class OtherVoucherWindowsTests
 
     <Fact>
     Public Sub ACostCentreLedgersLineTakesItsCostCentresFromTheCostAllocationDialogAndKeepsThemWhenReopened()
-        db.Execute("HomeCo", "INSERT INTO LEDGER (Name, ParentID, IsCostCentresOn) VALUES ('Centre Rent', 280, 1)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Centre Cash', 210)", "INSERT INTO tblCostCentre (Name) VALUES ('Head Office'), ('Branch')")
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name, ParentID, IsCostCentresOn) VALUES ('Centre Rent', 280, 1)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Centre Cash', 210)", "INSERT INTO CostCentre (Name) VALUES ('Head Office'), ('Branch')")
         Dim centres As String = "SELECT c.Name, c.Amount FROM CostCentreAllocation c INNER JOIN Vouchers v ON v.VouchersID = c.VouchersID WHERE v.Narration = 'Rent shared' ORDER BY c.Amount DESC"
         WithMain(Sub(main)
                      Dim voucher As Form = VoucherEntryTests.OpenVoucher(main, "Payment")

@@ -55,6 +55,13 @@ Partial Public Class ReportsR1Tests
                      Assert.Equal({"Ravi Traders", "12/15/2026 INV-1 0 8000 Dr", "Sub Total 8000 Dr"}, Rows(Grid(report, "grd"), 4, 5, 7, 8, 9, 10).Skip(1).Select(Function(x) String.Join(" ", x.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries))))
                      Customize(main, Sub(dlg) Period(dlg, New Date(2026, 1, 1), New Date(2026, 12, 14)))
                      Assert.Equal(0D, Grid(report, "grdGT").Float(0, 9))
+                     ' The bills payable: F12's list offers the creditors' group (Mehta paid 4000 in advance, on account).
+                     Customize(main, Sub(dlg)
+                                         Period(dlg, New Date(2026, 1, 1), New Date(2026, 12, 31))
+                                         Dim ledgers As BELMEVEL.UI.Controls.AutoCompleteCombo = CType(Field(dlg, "CboLedgerName"), BELMEVEL.UI.Controls.AutoCompleteCombo)
+                                         ledgers.SelectedIndex = ledgers.FindStringExact("Sundry Creditors")
+                                     End Sub)
+                     Assert.Equal({"Mehta Supplies", "On Account 4000 Dr", "Sub Total 4000 Dr"}, Rows(Grid(report, "grd"), 4, 5, 7, 8, 9, 10).Skip(1).Select(Function(x) String.Join(" ", x.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries))))
                  End Sub)
     End Sub
     ''' <summary>The rows of the report's grid, their cells' texts joined by single blanks.</summary>
@@ -132,11 +139,19 @@ Partial Public Class ReportsR1Tests
                                              End Sub)
                          report = Open("Depreciation")
                      End Using
-                     Assert.Equal({"Furniture 10.00 0.00 32.60 0 32.60"}, Lines(report, 1, 2, 3, 4, 5, 6))
+                     ' The asset's figures, its depreciation's, and the written-down value (7000 less 32.60).
+                     Assert.Equal({"Furniture 10.00 0.00 7000.00 0.00 7000.00 0.00 32.60 0 32.60 0.00 6967.40"}, Lines(report, Enumerable.Range(1, 12).ToArray()))
+                     Assert.Equal("Particulars Net Closing", Grid(report, "grd")(0, 1).Text & " " & Grid(report, "grd")(0, 12).Text)
                      Using OnReportCustomize(Sub(o) CType(o, ParamDepreciation).EndDate = New Date(2026, 12, 20))
                          Press(main, Keys.F12)
                      End Using
-                     Assert.Equal({"Furniture 10.00 0.00 11.51 0 11.51"}, Lines(report, 1, 2, 3, 4, 5, 6))
+                     Assert.Equal({"Furniture 10.00 0.00 7000.00 0.00 7000.00 0.00 11.51 0 11.51 0.00 6988.49"}, Lines(report, Enumerable.Range(1, 12).ToArray()))
+                     ' A double click on the row drills down to its ledger's voucher details: 7000 held 107 days to the year's end (31-Mar-2027).
+                     Using OnReportCustomize(Sub(o)
+                                             End Sub)
+                         Grid(report, "grd").RaiseCellDoubleClick(1, 1, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
+                     End Using
+                     Assert.Equal({"15-Dec-26 7000.0000 107 10.0000 205.21"}, Lines(main.MdiChildren.OfType(Of frmVoucherDetails)().Last(), 1, 2, 3, 4, 5))
                  End Sub)
     End Sub
     <Fact>

@@ -106,6 +106,15 @@ Public Class ReportsR1Tests
                      report.SetParam(New ParamDayBook With {.FromDate = New Date(2026, 12, 1), .ToDate = New Date(2026, 12, 31)})
                      report.UpdateReport()
                      Assert.Equal(New String() {"Cash 25000.0000 0", "Rent 0 10000.0000", "Ravi Traders 12000.0000 0"}, Rows(CType(Field(report, "GridControl1"), Syncfusion.Windows.Forms.Grid.GridControl), 2, 7, 8).Select(Function(x) x.Trim()).ToArray())
+                     Assert.True(CType(Field(report, "GridControl1"), Control).Visible)
+                     ' F12: the bank ledger from the options' list, over November.
+                     Customize(main, Sub(dlg)
+                                         Period(dlg, New Date(2026, 11, 1), New Date(2026, 11, 30))
+                                         Dim ledgers As BELMEVEL.UI.Controls.AutoCompleteCombo = CType(Field(dlg, "CboLedger"), BELMEVEL.UI.Controls.AutoCompleteCombo)
+                                         ledgers.SelectedIndex = ledgers.FindStringExact("State Bank")
+                                     End Sub)
+                     Assert.Equal(CStr(Ledger("State Bank")), CType(Field(report, "DisplayOptions"), ParamDayBook).DayBookAccKey)
+                     Assert.Empty(Rows(CType(Field(report, "GridControl1"), Syncfusion.Windows.Forms.Grid.GridControl), 2, 7, 8).Where(Function(x) x.Trim() <> ""))
                  End Sub)
     End Sub
 
@@ -138,7 +147,9 @@ Public Class ReportsR1Tests
                      Dim report As Form = Open("LedgerMonthlySummary")
                      Customize(main, Sub(dlg)
                                          Period(dlg, New Date(2026, 11, 1), New Date(2026, 12, 31))
-                                         CType(Field(dlg, "CboLedgerName"), BELMEVEL.UI.Controls.AutoCompleteCombo).ComboValue = "Main Cash"
+                                         Dim ledgers As BELMEVEL.UI.Controls.AutoCompleteCombo = CType(Field(dlg, "CboLedgerName"), BELMEVEL.UI.Controls.AutoCompleteCombo)
+                                         Assert.True(ledgers.Enabled)
+                                         ledgers.SelectedIndex = ledgers.FindStringExact("Main Cash")
                                      End Sub)
                      Assert.Equal(New String() {"Opening Balance   50000", "November 2026 0 4000 46000", "December 2026 0 25000 21000"}, Rows(Grid(report, "grd"), 1, 2, 3, 4))
                      Assert.Equal(29000D, Grid(report, "grdGT").Float(0, 3))

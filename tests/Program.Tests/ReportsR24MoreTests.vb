@@ -28,16 +28,19 @@ Public Class ReportsR24MoreTests
 
     <Fact>
     Public Sub R25StockQueryShowsTheItemsClosingStockAndItsOptionsPickAnother()
+        ' Gadget B under Finished Product, as the stock item screen stores it.
+        ReportsR24Tests.db.Execute("StockCo", "UPDATE tblStockItem SET Parentgroupid = (SELECT StockGroupID FROM StockGroup WHERE Name = 'Finished Product') WHERE Name = 'Gadget B' AND Parentgroupid IS NULL")
         ReportsR24Tests.WithMain(Sub(main)
                                      Dim report As Form = ReportsR24Tests.Open("StockQueryReport")
                                      Assert.Equal("Stock Query: Gadget B", report.Text)
+                                     Assert.Equal("Group " & CStr(ReportsR24Tests.db.Query("StockCo", "SELECT g.Name FROM tblStockItem s INNER JOIN StockGroup g ON g.StockGroupID = s.Parentgroupid WHERE s.Name = 'Gadget B'").Rows(0)(0)), ReportsR24Tests.Rows(Grid(report, "Grd"), 1, 2)(2))
                                      Assert.Equal({"Closing Balance 15.00", "Rate (Average Cost) 94.12", "Closing Value 1,411.76", "Last Purchased 6-Jan-2027  Supplier Beta  2.00 @ 100.00", "Last Sold 10-Dec-2026  Customer Alpha  2.00 @ 200.00"},
                                                   ReportsR24Tests.Rows(Grid(report, "Grd"), 1, 2).Skip(3).Take(5))
                                      Assert.Equal({"Opening Balance 10.00", "Main Location 5.00", "Total 15.00"}, ReportsR24Tests.Rows(Grid(report, "Grdgdwnbtdet"), 1, 2))
-                                     CustomizeFromMenu(report, Sub(dlg)
-                                                                   CType(Field(dlg, "cboStockItem"), ComboBox).Text = "Widget A"
-                                                                   CType(Field(dlg, "chkShowItemOfSameGroup"), CheckBox).Checked = True
-                                                               End Sub)
+                                     ReportsR24Tests.Customize(main, Sub(dlg)
+                                                                         CType(Field(dlg, "cboStockItem"), ComboBox).Text = "Widget A"
+                                                                         CType(Field(dlg, "chkShowItemOfSameGroup"), CheckBox).Checked = True
+                                                                     End Sub)
                                      Assert.Equal("Stock Query: Widget A", report.Text)
                                      Assert.Equal({"Closing Balance 23.00", "Rate (Average Cost) 43.33", "Closing Value 996.67"}, ReportsR24Tests.Rows(Grid(report, "Grd"), 1, 2).Skip(3).Take(3))
                                      Assert.Equal({"Gadget B 15.00 94.12 200.00"}, ReportsR24Tests.Rows(Grid(report, "GrdItemOfSameGroup"), 1, 2, 3, 4))
@@ -183,9 +186,14 @@ Public Class ReportsR24MoreTests
         ReportsR24Tests.db.ExecuteWith("StockCo", "INSERT INTO BillAllocations (VouchersID, Name, BillType, Amount, BillDate, LedgerID) VALUES (@p0, 'S-1', 1, 720, '2026-12-10', @p1)", sale, ReportsR24Tests.Ids("Customer Alpha"))
         Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "Outstanding Letter - Customer Alpha.xml")
         If IO.File.Exists(file) Then IO.File.Delete(file)
+        ReportsR24Tests.db.Execute("StockCo", "UPDATE LEDGER SET IsBillwiseOn = 1 WHERE Name = 'Customer Alpha'")
         ReportsR24Tests.WithMain(Sub(main)
                                      Dim report As BaseReports = CType(ReportsR24Tests.Open("BillsReceivables"), BaseReports)
-                                     CType(report, IReportForm).SetParam(New ParamBillsReceivables With {.LedgerID = ReportsR24Tests.Ids("Customer Alpha")})
+                                     ' The ledger chosen in the options (F12), whose bills the letter lists.
+                                     ReportsR24Tests.Customize(main, Sub(dlg)
+                                                                         Dim ledgers As BELMEVEL.UI.Controls.AutoCompleteCombo = CType(Field(dlg, "CboLedgerName"), BELMEVEL.UI.Controls.AutoCompleteCombo)
+                                                                         ledgers.SelectedIndex = ledgers.FindStringExact("Customer Alpha")
+                                                                     End Sub)
                                      Dim menu As ContextMenu = report.GetGrids()(0).ContextMenu
                                      ReportsR24Tests.Answer(Of Form)(Sub() menu.MenuItems.Cast(Of MenuItem)().Single(Function(m) m.Text = "&Letter").PerformClick(), Sub(box) box.Close())
                                  End Sub)
