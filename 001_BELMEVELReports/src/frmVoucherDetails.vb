@@ -107,7 +107,12 @@ Partial Public Class frmVoucherDetails
             Dim dtSorted As DataTable = ModGeneral.GetSortedDatatable(dt, 0, "VoucherDate, Amount", dt.Select(" VoucherDate<> '' "))
 
             dStartrow = Me.grd.Rows.Count
-
+            ' The columns' headings.
+            grd.ColCount = 5
+            Dim headings As String() = {"Date", "Amount", "Days", "Rate %", "Depreciation"}
+            For c As Integer = 1 To headings.Length
+                grd(0, c).Text = headings(c - 1)
+            Next
 
             For i As Integer = 0 To dtSorted.Rows.Count - 1
 

@@ -151,7 +151,9 @@ Partial Public Class ReportsR1Tests
                                              End Sub)
                          Grid(report, "grd").RaiseCellDoubleClick(1, 1, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
                      End Using
-                     Assert.Equal({"15-Dec-26 7000.0000 107 10.0000 205.21"}, Lines(main.MdiChildren.OfType(Of frmVoucherDetails)().Last(), 1, 2, 3, 4, 5))
+                     Dim details As Form = main.MdiChildren.OfType(Of frmVoucherDetails)().Last()
+                     Assert.Equal({"15-Dec-26 7000.0000 107 10.0000 205.21"}, Lines(details, 1, 2, 3, 4, 5))
+                     Assert.Equal("Date Depreciation", Grid(details, "grd")(0, 1).Text & " " & Grid(details, "grd")(0, 5).Text)
                  End Sub)
     End Sub
     <Fact>
