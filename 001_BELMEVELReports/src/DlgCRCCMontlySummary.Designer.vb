@@ -81,7 +81,7 @@ Partial Public Class DlgCRCCMontlySummary
         '
         'chkCloseBal
         '
-        Me.chkCloseBal.CheckAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.chkCloseBal.CheckAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.chkCloseBal.Location = New System.Drawing.Point(171, 185)
         Me.chkCloseBal.Name = "chkCloseBal"
         Me.chkCloseBal.Size = New System.Drawing.Size(192, 18)
@@ -90,7 +90,7 @@ Partial Public Class DlgCRCCMontlySummary
         '
         'chkNettTrans
         '
-        Me.chkNettTrans.CheckAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.chkNettTrans.CheckAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.chkNettTrans.Location = New System.Drawing.Point(171, 158)
         Me.chkNettTrans.Name = "chkNettTrans"
         Me.chkNettTrans.Size = New System.Drawing.Size(192, 18)
@@ -99,7 +99,7 @@ Partial Public Class DlgCRCCMontlySummary
         '
         'chkAverage
         '
-        Me.chkAverage.CheckAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.chkAverage.CheckAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.chkAverage.Location = New System.Drawing.Point(171, 284)
         Me.chkAverage.Name = "chkAverage"
         Me.chkAverage.Size = New System.Drawing.Size(192, 18)
@@ -108,7 +108,7 @@ Partial Public Class DlgCRCCMontlySummary
         '
         'chkPercent
         '
-        Me.chkPercent.CheckAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.chkPercent.CheckAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.chkPercent.Location = New System.Drawing.Point(171, 309)
         Me.chkPercent.Name = "chkPercent"
         Me.chkPercent.Size = New System.Drawing.Size(192, 18)
