@@ -30,8 +30,8 @@ Partial Public Class frmBankReconcilation
 
 
     ''' <summary>
-    ''' Grid column numbers. FillVouchers writes each voucher field at its value minus one, because
-    ''' iBankCol is -1. ManipulateTotal and cmdSave_Click use these numbers directly.
+    ''' Grid column numbers, under PrepareHeader's captions. FillVouchers, ManipulateTotal and
+    ''' cmdSave_Click use these numbers directly.
     ''' </summary>
     Private Enum ECOL
         ID = 1
@@ -63,8 +63,8 @@ Partial Public Class frmBankReconcilation
         If PreviousDate IsNot Nothing Then Exit Sub
         With Me.GridControl1
             If .RowCount < datarow Then .RowCount = datarow
-            .Item(datarow, ECOL.PARTICULARS - 1) = "Opening Balance"
-            .Item(datarow, ECOL.DrAmount - 1) = StoredOpening
+            .Item(datarow, ECOL.PARTICULARS) = "Opening Balance"
+            .Item(datarow, ECOL.DrAmount) = StoredOpening
             .Rows(datarow).ReadOnly = True
         End With
         datarow += 1
@@ -153,6 +153,7 @@ Partial Public Class frmBankReconcilation
             ' panel width.
             .Cols.Item(DataColumn + 1).Hidden = True
             .Cols.Item(DataColumn + 1).Width = 100
+            DataColumn = DataColumn + 1
             'Bank Date
             DataColumn = DataColumn + 1
             .Item(DataRow, DataColumn) = mlstrBankDate
@@ -176,8 +177,9 @@ Partial Public Class frmBankReconcilation
             'Hide it
             .Cols.Item(DataColumn).Hidden = True
 
-            ' Only the caption row is counted at this point.
+            ' Only the caption row is counted at this point; the rows below it follow.
             .RowCount = DataRow
+            DataRow += 1
             RefreshGrid(DataRow, DataColumn - 3)
         End With
     End Sub
@@ -233,8 +235,8 @@ Partial Public Class frmBankReconcilation
 
     ''' <summary>
     ''' Writes one grid row per voucher starting at datarow, and leaves datarow on the row after the
-    ''' last voucher. Because iBankCol is -1, fields land one column left of ECOL: the ID in column
-    ''' 0, the date in 1, and so on up to the credit in 8.
+    ''' last voucher. With iBankCol 0, fields land in their ECOL columns under the captions: the ID
+    ''' in column 1, the date in 2, and so on up to the credit in 9.
     ''' </summary>
     Private Sub FillVouchers(ByRef datarow As Integer, ByVal vrs As Collection.DayBook.VoucherRowCollection)
 
@@ -254,7 +256,7 @@ Partial Public Class frmBankReconcilation
                 PutOpeningAmount(PreviousDate, datarow)
                 dBankRow = datarow
                 If .RowCount < datarow Then .RowCount = datarow
-                iBankCol = -1
+                iBankCol = 0
                 .Item(datarow, ECOL.ID + iBankCol) = vr.ID
                 .Item(datarow, ECOL.VDate + iBankCol) = vr.Date_Renamed
                 .Item(datarow, ECOL.PARTICULARS + iBankCol) = vr.Ledgername
@@ -263,12 +265,12 @@ Partial Public Class frmBankReconcilation
                 .Item(datarow, ECOL.Bank_Date + iBankCol) = vr.BankDate
                 .Item(datarow, ECOL.DrAmount + iBankCol) = vr.Debit
                 .Item(datarow, ECOL.CrAmount + iBankCol) = vr.Credit
-                ' The cheque number is written a second time into column 5. This copy stays
-                ' editable while column 4 is locked.
+                ' The cheque number is written a second time into column 6. This copy stays
+                ' editable while column 5 is locked.
                 .Item(datarow, ECOL.Cheque_No + iBankCol + 1) = vr.ChequeNo
 
                 ' The row is opened for editing, then every column is locked again except the ID
-                ' (0), the cheque copy (5) and the bank date (6).
+                ' (1), the cheque copy (6) and the bank date (7).
                 .Rows(datarow).ReadOnly = False
                 .Item(datarow, ECOL.VType + iBankCol).ReadOnly = True
                 .Item(datarow, ECOL.Cheque_No + iBankCol).ReadOnly = True

@@ -105,7 +105,8 @@ Public Class ReportsR1Tests
                      Dim report As IReportForm = CType(Open("BankReconcilation"), IReportForm)
                      report.SetParam(New ParamDayBook With {.FromDate = New Date(2026, 12, 1), .ToDate = New Date(2026, 12, 31)})
                      report.UpdateReport()
-                     Assert.Equal(New String() {"Cash 25000.0000 0", "Rent 0 10000.0000", "Ravi Traders 12000.0000 0"}, Rows(CType(Field(report, "GridControl1"), Syncfusion.Windows.Forms.Grid.GridControl), 2, 7, 8).Select(Function(x) x.Trim()).ToArray())
+                     Assert.Equal(New String() {"Opening Balance 0", "Cash 25000.0000 0", "Rent 0 10000.0000", "Ravi Traders 12000.0000 0"}, Rows(CType(Field(report, "GridControl1"), Syncfusion.Windows.Forms.Grid.GridControl), 3, 8, 9).Select(Function(x) x.Trim()).ToArray())
+                     Assert.Equal("Particulars Debit", CType(Field(report, "GridControl1"), Syncfusion.Windows.Forms.Grid.GridControl)(0, 3).Text & " " & CType(Field(report, "GridControl1"), Syncfusion.Windows.Forms.Grid.GridControl)(0, 8).Text)
                      Assert.True(CType(Field(report, "GridControl1"), Control).Visible)
                      ' F12: the bank ledger from the options' list, over November.
                      Customize(main, Sub(dlg)
@@ -114,7 +115,7 @@ Public Class ReportsR1Tests
                                          ledgers.SelectedIndex = ledgers.FindStringExact("State Bank")
                                      End Sub)
                      Assert.Equal(CStr(Ledger("State Bank")), CType(Field(report, "DisplayOptions"), ParamDayBook).DayBookAccKey)
-                     Assert.Empty(Rows(CType(Field(report, "GridControl1"), Syncfusion.Windows.Forms.Grid.GridControl), 2, 7, 8).Where(Function(x) x.Trim() <> ""))
+                     Assert.Empty(Rows(CType(Field(report, "GridControl1"), Syncfusion.Windows.Forms.Grid.GridControl), 3, 8, 9).Where(Function(x) x.Trim() <> ""))
                  End Sub)
     End Sub
 

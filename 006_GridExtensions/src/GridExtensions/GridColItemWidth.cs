@@ -1,7 +1,7 @@
 namespace GridExtensions
 {
     /// <summary>The default column width of a data entry grid and the unit it is given in
-    /// (DataEntryGrid.ColItemWidth); stored.</summary>
+    /// (DataEntryGrid.ColItemWidth); widths set in cells are characters of the grid's font (GridColWidths).</summary>
     public class GridColItemWidth
     {
         public Syncfusion.Drawing.MeasureType WidthType { get; set; }
