@@ -30,8 +30,8 @@ Partial Public Class frmBankReconcilation
 
 
     ''' <summary>
-    ''' Grid column numbers. FillVouchers writes each voucher field at its value minus one, because
-    ''' iBankCol is -1. ManipulateTotal and cmdSave_Click use these numbers directly.
+    ''' Grid column numbers, under PrepareHeader's captions. FillVouchers, ManipulateTotal and
+    ''' cmdSave_Click use these numbers directly.
     ''' </summary>
     Private Enum ECOL
         ID = 1
@@ -63,8 +63,8 @@ Partial Public Class frmBankReconcilation
         If PreviousDate IsNot Nothing Then Exit Sub
         With Me.GridControl1
             If .RowCount < datarow Then .RowCount = datarow
-            .Item(datarow, ECOL.PARTICULARS - 1) = "Opening Balance"
-            .Item(datarow, ECOL.DrAmount - 1) = StoredOpening
+            .Item(datarow, ECOL.PARTICULARS) = "Opening Balance"
+            .Item(datarow, ECOL.DrAmount) = StoredOpening
             .Rows(datarow).ReadOnly = True
         End With
         datarow += 1
@@ -153,6 +153,7 @@ Partial Public Class frmBankReconcilation
             ' panel width.
             .Cols.Item(DataColumn + 1).Hidden = True
             .Cols.Item(DataColumn + 1).Width = 100
+            DataColumn = DataColumn + 1
             'Bank Date
             DataColumn = DataColumn + 1
             .Item(DataRow, DataColumn) = mlstrBankDate
@@ -176,8 +177,9 @@ Partial Public Class frmBankReconcilation
             'Hide it
             .Cols.Item(DataColumn).Hidden = True
 
-            ' Only the caption row is counted at this point.
+            ' Only the caption row is counted at this point; the rows below it follow.
             .RowCount = DataRow
+            DataRow += 1
             RefreshGrid(DataRow, DataColumn - 3)
         End With
     End Sub
@@ -233,8 +235,8 @@ Partial Public Class frmBankReconcilation
 
     ''' <summary>
     ''' Writes one grid row per voucher starting at datarow, and leaves datarow on the row after the
-    ''' last voucher. Because iBankCol is -1, fields land one column left of ECOL: the ID in column
-    ''' 0, the date in 1, and so on up to the credit in 8.
+    ''' last voucher. With iBankCol 0, fields land in their ECOL columns under the captions: the ID
+    ''' in column 1, the date in 2, and so on up to the credit in 9.
     ''' </summary>
     Private Sub FillVouchers(ByRef datarow As Integer, ByVal vrs As Collection.DayBook.VoucherRowCollection)
 
@@ -254,7 +256,7 @@ Partial Public Class frmBankReconcilation
                 PutOpeningAmount(PreviousDate, datarow)
                 dBankRow = datarow
                 If .RowCount < datarow Then .RowCount = datarow
-                iBankCol = -1
+                iBankCol = 0
                 .Item(datarow, ECOL.ID + iBankCol) = vr.ID
                 .Item(datarow, ECOL.VDate + iBankCol) = vr.Date_Renamed
                 .Item(datarow, ECOL.PARTICULARS + iBankCol) = vr.Ledgername
@@ -263,12 +265,12 @@ Partial Public Class frmBankReconcilation
                 .Item(datarow, ECOL.Bank_Date + iBankCol) = vr.BankDate
                 .Item(datarow, ECOL.DrAmount + iBankCol) = vr.Debit
                 .Item(datarow, ECOL.CrAmount + iBankCol) = vr.Credit
-                ' The cheque number is written a second time into column 5. This copy stays
-                ' editable while column 4 is locked.
+                ' The cheque number is written a second time into column 6. This copy stays
+                ' editable while column 5 is locked.
                 .Item(datarow, ECOL.Cheque_No + iBankCol + 1) = vr.ChequeNo
 
                 ' The row is opened for editing, then every column is locked again except the ID
-                ' (0), the cheque copy (5) and the bank date (6).
+                ' (1), the cheque copy (6) and the bank date (7).
                 .Rows(datarow).ReadOnly = False
                 .Item(datarow, ECOL.VType + iBankCol).ReadOnly = True
                 .Item(datarow, ECOL.Cheque_No + iBankCol).ReadOnly = True
@@ -411,7 +413,7 @@ Partial Public Class frmBankReconcilation
     ''' <summary>
     ''' The bank ledger's lines (DayBookAccKey; else the first ledger of the Bank Accounts group) on
     ''' the vouchers of the period, oldest first: the other ledger, cheque number, the amount the bank
-    ''' was debited or credited; StoredOpening becomes the bank's balance before the period.
+    ''' was debited or credited; StoredOpening becomes the bank's balance before the period (with its opening balance).
     ''' </summary>
     Private Function GetBankVouchers() As Collection.DayBook.VoucherData
         Dim db As New DBMisc()
@@ -419,7 +421,7 @@ Partial Public Class frmBankReconcilation
             db.ExecuteQueryReturnField("SELECT TOP 1 l.ID FROM LEDGER l INNER JOIN [Group] g ON g.GroupID = l.ParentID WHERE g.Name = @p0 ORDER BY l.Name", "Bank Accounts"))
         Dim data As New Collection.DayBook.VoucherData With {.VoucherRows = New Collection.DayBook.VoucherRowCollection}
         If ledgerID Is Nothing OrElse IsDBNull(ledgerID) Then Return data
-        StoredOpening = CDec(db.ExecuteQueryReturnField("SELECT ISNULL(SUM(CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END), 0) FROM AccountingAllocations a INNER JOIN Vouchers v ON v.VouchersID = a.VouchersID WHERE v.IsCancelled = 0 AND a.LedgerID = @p0 AND v.VoucherDate < @p1", CInt(ledgerID), DisplayOptions.StartDate))
+        StoredOpening = CDec(db.ExecuteQueryReturnField("SELECT ISNULL(SUM(CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END), 0) FROM AccountingAllocationsWithOpening a INNER JOIN VouchersWithOpening v ON v.VouchersID = a.VouchersID WHERE v.IsCancelled = 0 AND a.LedgerID = @p0 AND v.VoucherDate < @p1", CInt(ledgerID), DisplayOptions.StartDate))
         Dim dt As DataTable = db.GetDataTableSQL(
             "SELECT v.VouchersID, v.VoucherDate, v.EntityType, v.ChequeNumber, a.DeemedPositive, a.Amount, " &
             "(SELECT TOP 1 l.Name FROM AccountingAllocations o INNER JOIN LEDGER l ON l.ID = o.LedgerID WHERE o.VouchersID = v.VouchersID AND o.LedgerID <> a.LedgerID) AS Particulars " &

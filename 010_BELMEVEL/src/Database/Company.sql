@@ -1951,3 +1951,12 @@ FROM AccountingAllocations a JOIN Vouchers v ON v.VouchersID = a.VouchersID LEFT
  LEFT JOIN tblTender td ON td.ID = (SELECT MIN(x.ID) FROM tblTender x WHERE x.LedgerID = a.LedgerID) LEFT JOIN tblCurrency c ON c.Currency_ID = td.CurrencyID
 WHERE v.EntityType = 'POSInvoice' AND a.DeemedPositive = 1 AND v.IsCancelled = 0
 GO
+-- i26: the ledgers' opening balances (typed on the ledger screen: LEDGER.OpeningBalance, BalanceType 1 = Cr) as one line per ledger
+-- on a voucher of its own (VouchersID = -the ledger's ID) dated before the books begin, beside the vouchers' lines; read by 001's
+-- trial balance, balance sheet, ratio analysis, fund flow (and monthly fund flow), receipts & payments and ledger monthly summary.
+CREATE VIEW AccountingAllocationsWithOpening AS SELECT VouchersID, LedgerID, Amount, DeemedPositive FROM AccountingAllocations
+UNION ALL SELECT -ID, ID, OpeningBalance, CASE WHEN BalanceType = 1 THEN 0 ELSE 1 END FROM LEDGER WHERE OpeningBalance <> 0
+GO
+CREATE VIEW VouchersWithOpening AS SELECT VouchersID, VoucherDate, IsCancelled, IsOptional FROM Vouchers
+UNION ALL SELECT -ID, CAST('1900-01-01' AS datetime), 0, 0 FROM LEDGER WHERE OpeningBalance <> 0
+GO
