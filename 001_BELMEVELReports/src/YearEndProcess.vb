@@ -225,11 +225,11 @@ Public Class YearEndProcess
 #End Region
 
 #Region "Update Ledger Opening Balances"
-    ''' <summary>Each ledger of the new period opens with the closing balance of the last: its opening balance and the lines of the live vouchers (debit positive).</summary>
+    ''' <summary>Each ledger of the new period opens with the closing balance of the last: its opening balance (BalanceType 1 = Cr, as the ledger screen keeps it) and the lines of the live vouchers (debit positive).</summary>
     Public Sub UpdateLedgerOpeningBalances() Implements IYearEndProcess.UpdateLedgerOpeningBalances
-        For Each r As DataRow In Query(_sourceConnection, "SELECT l.Name, ISNULL(l.OpeningBalance, 0) + ISNULL((SELECT SUM(CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END) " &
+        For Each r As DataRow In Query(_sourceConnection, "SELECT l.Name, CASE WHEN l.BalanceType = 1 THEN -ISNULL(l.OpeningBalance, 0) ELSE ISNULL(l.OpeningBalance, 0) END + ISNULL((SELECT SUM(CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END) " &
                                        "FROM AccountingAllocations a INNER JOIN Vouchers v ON v.VouchersID = a.VouchersID WHERE a.LedgerID = l.ID AND v.IsCancelled = 0 AND v.IsOptional = 0), 0) AS Closing FROM LEDGER l").Rows
-            Query(_destination, "UPDATE LEDGER SET OpeningBalance = @p0 WHERE Name = @p1", r("Closing"), r("Name"))
+            Query(_destination, "UPDATE LEDGER SET OpeningBalance = @p0, BalanceType = @p1 WHERE Name = @p2", Math.Abs(CDec(r("Closing"))), If(CDec(r("Closing")) < 0, 1, 0), r("Name"))
         Next
         RaiseEvent Progress()
     End Sub

@@ -5,16 +5,19 @@ Partial Public Class MasterDataToolsTests
 
     <Fact>
     Public Sub ExportedLedgersImportIntoASecondCompanyAsTheyWere()
-        OnScreen(WID.Masters.Accounts.Ledger, Sub(f)
-                                                  Press(f, Keys.Alt Or Keys.C)
-                                                  Find(f, "txtName").Text = "Round Trip Traders"
-                                                  CType(Find(f, "cmbGroups"), ComboBox).SelectedValue = 280
-                                                  Press(f, Keys.Control Or Keys.A)
-                                              End Sub)
-        Dim ledgers As String = IO.Path.Combine(IO.Path.GetTempPath(), "ledgers-" & Guid.NewGuid().ToString("N") & ".xls")
-        Call New BELMEVEL.Masters.ExportToExcel().CreateLedgerTemplate(ledgers)
+        ' Both companies new, so the export holds only the groups every company has.
+        db.CreateCompanyDatabase("ExcelSourceCo")
         db.CreateCompanyDatabase("ExcelRoundTripCo")
+        Dim ledgers As String = IO.Path.Combine(IO.Path.GetTempPath(), "ledgers-" & Guid.NewGuid().ToString("N") & ".xls")
         Try
+            gCompany.Database = "ExcelSourceCo"
+            OnScreen(WID.Masters.Accounts.Ledger, Sub(f)
+                                                      Press(f, Keys.Alt Or Keys.C)
+                                                      Find(f, "txtName").Text = "Round Trip Traders"
+                                                      CType(Find(f, "cmbGroups"), ComboBox).SelectedValue = 280
+                                                      Press(f, Keys.Control Or Keys.A)
+                                                  End Sub)
+            Call New BELMEVEL.Masters.ExportToExcel().CreateLedgerTemplate(ledgers)
             gCompany.Database = "ExcelRoundTripCo"
             OnScreen(WID.Others.Import, Sub(f)
                                             CType(Field(f, "cmbEntity"), ComboBox).SelectedItem = "Ledger Master"

@@ -253,6 +253,8 @@ Public Class ReportsR24Tests
                  End Sub)
         Assert.Equal("23.0000 43.3333 996.6700", db.Query("StockCo2027", "SELECT Openingbalance, Openingrate, Openingvalue FROM tblStockItem WHERE Name = 'Widget A'").Rows(0).ItemArray.Select(Function(v) CDec(v).ToString("0.0000")).Aggregate(Function(a, b) a & " " & b))
         Assert.Equal(1760D, CDec(db.Query("StockCo2027", "SELECT OpeningBalance FROM LEDGER WHERE Name = 'Customer Alpha'").Rows(0)(0)))
+        ' A credit closing opens as the ledger screen keeps a credit opening: the amount, BalanceType 1 (Cr).
+        Assert.Equal("1", CStr(db.Query("StockCo2027", "SELECT BalanceType FROM LEDGER WHERE Name = 'Sales' AND OpeningBalance > 0").Rows(0)(0)))
 
         ' A next period's company not made yet is made first, over the year after StockCo's period, then takes the balances.
         db.ExecuteWith("StockCo", "INSERT INTO tblAccountingPeriods (FiscalPeriodID, FiscalPeriod, StartDate, EndDate) VALUES (1, '2026-2027', '2026-04-01', '2027-03-31')")
