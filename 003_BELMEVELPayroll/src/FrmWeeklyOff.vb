@@ -45,10 +45,12 @@ Friend Class frmWeeklyOff
 
     Public Sub CreateNew() Implements IDataEntry.CreateNew
         EmptyFill()
+        MyBase.CreateNew()
+        cmbUnderView.SelectedIndex = -1
     End Sub
 
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
-
+        DeleteData()
     End Sub
 
     Public Sub PrintDirect() Implements IDataEntry.PrintDirect
@@ -92,8 +94,11 @@ Friend Class frmWeeklyOff
     ''' <summary>
     ''' Overrides the base handler, so base behaviour runs only if this calls MyBase.
     ''' </summary>
-    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbUnderView.SelectedIndexChanged
+        If Initializing OrElse cmbUnderView.SelectedIndex < 0 Then Return
+        RetrieveData()
+        ModeCA = eSaveModeType.Alter
+        IsAddMode = False
     End Sub
 
     ''' <summary>A new weekly off: no name, no day chosen.</summary>
@@ -102,23 +107,45 @@ Friend Class frmWeeklyOff
         ChkListDays.UnCheckAll()
     End Sub
 
+    ''' <summary>Shows the weekly off chosen in the base's record list: its name, its days ticked.</summary>
     Private Sub RetrieveData()
-
+        Dim row As DataRow = PayrollQuery.Table("SELECT DayName, Days FROM WeeklyOff WHERE WeeklyOffID = @P0", cmbUnderView.SelectedValue).Rows(0)
+        EmptyFill()
+        TxtName.Text = Convert.ToString(row("DayName"))
+        For Each day As String In Convert.ToString(row("Days")).Split(","c)
+            If day <> "" Then ChkListDays.SetItemChecked(ChkListDays.FindStringExact(day), True)
+        Next
     End Sub
 
+    ''' <summary>Removes the weekly off chosen in the record list.</summary>
     Private Sub DeleteData()
+        PayrollQuery.Scalar("DELETE FROM WeeklyOff WHERE WeeklyOffID = @P0", cmbUnderView.SelectedValue)
+        FillList()
+    End Sub
 
+    ''' <summary>Lists the saved weekly offs in the base's record list, none chosen.</summary>
+    Private Sub FillList()
+        Initializing = True
+        FillUnderViewCombo("SELECT WeeklyOffID, DayName FROM WeeklyOff ORDER BY DayName", "DayName", "WeeklyOffID")
+        cmbUnderView.SelectedIndex = -1
+        Initializing = False
     End Sub
 
     ''' <summary>
     ''' Stores the weekly off under its name with the days chosen (WeeklyOff.Days, their names
-    ''' comma-separated); the screen goes on with a new one. Nothing is saved without a name.
+    ''' comma-separated), or alters the one chosen in the record list; the screen goes on with a new one.
+    ''' Nothing is saved without a name.
     ''' </summary>
     Private Function SaveData() As Boolean
         If TxtName.Text.Trim() = "" Then Return False
         Dim days As String = String.Join(",", ChkListDays.CheckedItems.Cast(Of Object)().Select(Function(d) CStr(d)))
-        PayrollQuery.Scalar("INSERT INTO WeeklyOff (DayName, Days) VALUES (@P0, @P1)", TxtName.Text.Trim(), days)
+        If cmbUnderView.SelectedIndex < 0 Then
+            PayrollQuery.Scalar("INSERT INTO WeeklyOff (DayName, Days) VALUES (@P0, @P1)", TxtName.Text.Trim(), days)
+        Else
+            PayrollQuery.Scalar("UPDATE WeeklyOff SET DayName = @P0, Days = @P1 WHERE WeeklyOffID = @P2", TxtName.Text.Trim(), days, cmbUnderView.SelectedValue)
+        End If
         EmptyFill()
+        FillList()
         Return True
     End Function
 
@@ -136,12 +163,14 @@ Friend Class frmWeeklyOff
     End Sub
 #End Region
 
-    Private Sub frmWeeklyOff_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+    Private Sub frmWeeklyOff_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        FillList()
+        MyBase.txtName.Visible = False
+        pnlMasterName.Visible = True
 
     End Sub
     ''' <summary>
-    ''' Like the Load, ItemCheck and list Validating handlers, this has no Handles clause and runs
+    ''' Like the ItemCheck and list Validating handlers, this has no Handles clause and runs
     ''' only once attached with AddHandler.
     ''' </summary>
     Private Sub TxtName_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)

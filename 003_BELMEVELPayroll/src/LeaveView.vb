@@ -11,6 +11,13 @@ Public Class LeaveView
 
 #Region " Methods "
 
+    ''' <summary>The stored leave types (ID, LeaveName), by name: the screen's record list.</summary>
+    Public Overrides ReadOnly Property DataView() As System.Data.DataView
+        Get
+            Return PayrollQuery.Table("SELECT LeaveID AS ID, LeaveName FROM LeaveMaster ORDER BY LeaveName").DefaultView
+        End Get
+    End Property
+
     ''' <summary>
     ''' Returns the new leave type as ILeave, so callers depend only on the interface.
     ''' </summary>

@@ -34,6 +34,13 @@ Public Class LoanView
 
 #Region " Methods "
 
+    ''' <summary>The stored loan types (ID, Name), by name: the screen's record list.</summary>
+    Public Overrides ReadOnly Property DataView() As System.Data.DataView
+        Get
+            Return PayrollQuery.Table("SELECT LoanID AS ID, LoanName AS Name FROM LoanMaster ORDER BY LoanName").DefaultView
+        End Get
+    End Property
+
     ''' <summary>
     ''' Returns the new loan as ILoan, so callers depend only on the interface.
     ''' </summary>

@@ -12,6 +12,13 @@ Public Class LocationView
 
 #Region " Methods "
 
+    ''' <summary>The stored locations (ID, Name), by name: the screen's record list.</summary>
+    Public Overrides ReadOnly Property DataView() As System.Data.DataView
+        Get
+            Return PayrollQuery.Table("SELECT LocationID AS ID, Location AS Name FROM Location ORDER BY Location").DefaultView
+        End Get
+    End Property
+
 
     ''' <summary>
     ''' Returns the new location as ILocation, so callers depend only on the interface.

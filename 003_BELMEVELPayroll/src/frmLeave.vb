@@ -30,6 +30,8 @@ Friend Class frmLeave : Inherits MasterBaseNew : Implements IDataEntry, IWindowI
     Public Sub CreateNew() Implements BELMEVEL.IDataEntry.CreateNew
         Dim i As ILeave = TCModel.CreateClass(GetType(ILeave))
         i.ID = 0
+        MyBase.CreateNew()
+        cmbUnderView.SelectedIndex = -1
     End Sub
 
     Public Sub DeleteEntry() Implements BELMEVEL.IDataEntry.DeleteEntry
@@ -64,9 +66,22 @@ Friend Class frmLeave : Inherits MasterBaseNew : Implements IDataEntry, IWindowI
 
     End Sub
 
-    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    ''' <summary>Choosing a saved leave type in the base's record list shows it, to alter or delete.</summary>
+    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbUnderView.SelectedIndexChanged
+        If Initializing OrElse cmbUnderView.SelectedIndex < 0 Then Return
+        RetrieveData()
+        ModeCA = eSaveModeType.Alter
+        IsAddMode = False
 
+    End Sub
 
+    ''' <summary>Lists the saved leave types again in the base's record list, choosing the one of id (none when Nothing).</summary>
+    Private Sub FillList(ByVal id As Object)
+        Initializing = True
+        FillComboFromView(cmbUnderView, New BOAL.LeaveView(), "LeaveName", "ID")
+        cmbUnderView.SelectedIndex = -1
+        Initializing = False
+        If id IsNot Nothing Then cmbUnderView.SelectedValue = id
     End Sub
 
     Private Sub EmptyFill()
@@ -123,7 +138,7 @@ Friend Class frmLeave : Inherits MasterBaseNew : Implements IDataEntry, IWindowI
         ' The form reloads only after a clean save. On error, the user's edits stay on screen and
         ' False is returned.
         If Not l.HasErrors Then
-
+            FillList(l.ID)
             EmptyFill()
             RetrieveData()
         End If
@@ -142,6 +157,7 @@ Friend Class frmLeave : Inherits MasterBaseNew : Implements IDataEntry, IWindowI
         Dim l As ILeave = TCModel.CreateClass(GetType(ILeave))
         l.ID = ReadFromComboValue(cmbUnderView)
         l.Delete()
+        FillList(Nothing)
     End Sub
 
 #End Region
@@ -154,6 +170,9 @@ Friend Class frmLeave : Inherits MasterBaseNew : Implements IDataEntry, IWindowI
         Initializing = True
         MyBase.ManageTitle(cmbUnderView.Text, Me)
         FillComboFromView(cmbUnderView, New BOAL.LeaveView(), "LeaveName", "ID")
+        cmbUnderView.SelectedIndex = -1
+        MyBase.txtName.Visible = False
+        pnlMasterName.Visible = True
         Initializing = False
 
     End Sub

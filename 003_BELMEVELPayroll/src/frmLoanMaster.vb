@@ -21,6 +21,9 @@ Friend Class frmLoanMaster : Inherits MasterBaseNew : Implements IDataEntry, IWi
     Public Sub CreateNew() Implements BELMEVEL.IDataEntry.CreateNew
         Dim c As ILoan = TCModel.CreateClass(GetType(ILoan))
         c.ID = 0
+        MyBase.CreateNew()
+        cmbUnderView.SelectedIndex = -1
+        Me.TxtName.Text = ""
     End Sub
 
     Public Sub DeleteEntry() Implements BELMEVEL.IDataEntry.DeleteEntry
@@ -57,8 +60,12 @@ Friend Class frmLoanMaster : Inherits MasterBaseNew : Implements IDataEntry, IWi
     End Sub
 
 
-    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-
+    ''' <summary>Choosing a saved record in the base's record list shows it, to alter or delete.</summary>
+    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbUnderView.SelectedIndexChanged
+        If Initializing OrElse cmbUnderView.SelectedIndex < 0 Then Return
+        RetrieveData()
+        ModeCA = eSaveModeType.Alter
+        IsAddMode = False
 
     End Sub
     ''' <summary>
@@ -83,6 +90,7 @@ Friend Class frmLoanMaster : Inherits MasterBaseNew : Implements IDataEntry, IWi
         Dim c As ILoan = TCModel.CreateClass(GetType(ILoan))
         c.ID = ReadFromComboValue(cmbUnderView)
         c.Delete()
+        FillList(Nothing)
     End Sub
     ''' <summary>
     ''' Fetch first, then overwrite, so unassigned properties keep their stored values. ID is reset
@@ -98,12 +106,21 @@ Friend Class frmLoanMaster : Inherits MasterBaseNew : Implements IDataEntry, IWi
         c.Save()
         ' Reload only after a clean save. On error, the typed name stays and False is returned.
         If Not c.HasErrors Then
-
+            FillList(c.ID)
             EmptyFill()
             RetrieveData()
         End If
         Return Not c.HasErrors
     End Function
+    ''' <summary>Lists the saved records again in the base's record list, choosing the one of id (none when Nothing).</summary>
+    Private Sub FillList(ByVal id As Object)
+        Initializing = True
+        FillComboFromView(cmbUnderView, New BOAL.LoanView(), "Name", "ID")
+        cmbUnderView.SelectedIndex = -1
+        Initializing = False
+        If id IsNot Nothing Then cmbUnderView.SelectedValue = id
+    End Sub
+
     Private Sub EmptyFill()
         loan = TCModel.CreateClass(GetType(ILoan))
         loan.ID = 0
@@ -120,6 +137,9 @@ Friend Class frmLoanMaster : Inherits MasterBaseNew : Implements IDataEntry, IWi
         Initializing = True
         MyBase.ManageTitle(cmbUnderView.Text, Me)
         FillComboFromView(cmbUnderView, New BOAL.LoanView(), "Name", "ID")
+        cmbUnderView.SelectedIndex = -1
+        MyBase.txtName.Visible = False
+        pnlMasterName.Visible = True
         MapReadWrite()
 
         Initializing = False

@@ -22,6 +22,9 @@ Friend Class frmLocationMaster : Inherits MasterBaseNew : Implements IDataEntry,
     Public Sub CreateNew() Implements BELMEVEL.IDataEntry.CreateNew
         Dim i As ILocation = TCModel.CreateClass(GetType(ILocation))
         i.ID = 0
+        MyBase.CreateNew()
+        cmbUnderView.SelectedIndex = -1
+        Me.TxtName.Text = ""
     End Sub
 
     Public Sub DeleteEntry() Implements BELMEVEL.IDataEntry.DeleteEntry
@@ -59,8 +62,12 @@ Friend Class frmLocationMaster : Inherits MasterBaseNew : Implements IDataEntry,
     End Sub
 
 
-    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-
+    ''' <summary>Choosing a saved record in the base's record list shows it, to alter or delete.</summary>
+    Protected Overrides Sub cmbUnderView_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbUnderView.SelectedIndexChanged
+        If Initializing OrElse cmbUnderView.SelectedIndex < 0 Then Return
+        RetrieveData()
+        ModeCA = eSaveModeType.Alter
+        IsAddMode = False
 
     End Sub
     ''' <summary>
@@ -86,6 +93,7 @@ Friend Class frmLocationMaster : Inherits MasterBaseNew : Implements IDataEntry,
         Dim i As ILocation = TCModel.CreateClass(GetType(ILocation))
         i.ID = ReadFromComboValue(cmbUnderView)
         i.Delete()
+        FillList(Nothing)
     End Sub
     ''' <summary>
     ''' Fetch before assigning so unset properties keep their stored values. ID is set again so Save
@@ -102,12 +110,21 @@ Friend Class frmLocationMaster : Inherits MasterBaseNew : Implements IDataEntry,
         ' Reload only after a clean save. On failure, the entered name remains and False is
         ' returned.
         If Not i.HasErrors Then
-
+            FillList(i.ID)
             EmptyFill()
             RetrieveData()
         End If
         Return Not i.HasErrors
     End Function
+    ''' <summary>Lists the saved records again in the base's record list, choosing the one of id (none when Nothing).</summary>
+    Private Sub FillList(ByVal id As Object)
+        Initializing = True
+        FillComboFromView(cmbUnderView, New BOAL.LocationView(), "Name", "ID")
+        cmbUnderView.SelectedIndex = -1
+        Initializing = False
+        If id IsNot Nothing Then cmbUnderView.SelectedValue = id
+    End Sub
+
     Private Sub EmptyFill()
         loc = TCModel.CreateClass(GetType(ILocation))
         loc.ID = 0
@@ -125,6 +142,9 @@ Friend Class frmLocationMaster : Inherits MasterBaseNew : Implements IDataEntry,
         Initializing = True
         MyBase.ManageTitle(cmbUnderView.Text, Me)
         FillComboFromView(cmbUnderView, New BOAL.LocationView(), "Name", "ID")
+        cmbUnderView.SelectedIndex = -1
+        MyBase.txtName.Visible = False
+        pnlMasterName.Visible = True
         MapReadWrite()
 
         Initializing = False

@@ -1,0 +1,73 @@
+Imports BELMEVEL.UI
+
+''' <summary>The payroll masters kept in the base screen's record list (Tools > Payroll > Masters): saved, shown again, deleted.</summary>
+<Collection("Company")>
+Public Class PayrollMastersTests
+    Private ReadOnly db As CompanyDatabaseFixture
+
+    Public Sub New(ByVal fixture As CompanyDatabaseFixture)
+        db = fixture
+    End Sub
+
+    ''' <summary>Saves what fill types in master caption, opens it again, chooses name in its record list,
+    ''' reads the screen with read, deletes it (Alt+D, Yes); what read gave.</summary>
+    Private Shared Function SaveShowAndDelete(ByVal caption As String, ByVal name As String, ByVal fill As Action(Of Form), ByVal read As Func(Of Form, String)) As String
+        Dim shown As String = Nothing
+        PayrollGalleryTests.InMain(Sub(main)
+                                       Dim f As Form = PayrollGalleryTests.OpenFromGallery(main, "Masters", caption)
+                                       fill(f)
+                                       Press(f, Keys.Control Or Keys.A)
+                                       f.Close()
+                                       f = PayrollGalleryTests.OpenFromGallery(main, "Masters", caption)
+                                       Dim list As ComboBox = CType(Field(f, "cmbUnderView"), ComboBox)
+                                       list.SelectedIndex = list.FindStringExact(name)
+                                       shown = read(f)
+                                       Press(f, Keys.Alt Or Keys.D)
+                                       Assert.Equal(-1, list.FindStringExact(name))
+                                   End Sub, answerYes:=True)
+        Return shown
+    End Function
+
+    <Fact>
+    Public Sub AWeeklyOffIsShownAgainFromTheListAndDeleted()
+        Dim shown As String = SaveShowAndDelete("Weekly Off", "Night Shift Off",
+            Sub(f)
+                CType(Field(f, "TxtName"), Control).Text = "Night Shift Off"
+                Dim days As CheckedListBox = CType(Field(f, "ChkListDays"), CheckedListBox)
+                days.SetItemChecked(days.FindStringExact("Friday"), True)
+            End Sub,
+            Function(f) CType(Field(f, "TxtName"), Control).Text & " " & String.Join(",", CType(Field(f, "ChkListDays"), CheckedListBox).CheckedItems.Cast(Of Object)()))
+        Assert.Equal("Night Shift Off Friday", shown)
+        Assert.Empty(db.Query("HomeCo", "SELECT WeeklyOffID FROM WeeklyOff WHERE DayName = 'Night Shift Off'").Rows)
+    End Sub
+
+    <Fact>
+    Public Sub ALocationIsShownAgainFromTheListAndDeleted()
+        Dim shown As String = SaveShowAndDelete("Location", "Nashik Yard",
+            Sub(f) CType(Field(f, "TxtName"), Control).Text = "Nashik Yard",
+            Function(f) CType(Field(f, "TxtName"), Control).Text)
+        Assert.Equal("Nashik Yard", shown)
+        Assert.Empty(db.Query("HomeCo", "SELECT LocationID FROM Location WHERE Location = 'Nashik Yard'").Rows)
+    End Sub
+
+    <Fact>
+    Public Sub ALoanTypeIsShownAgainFromTheListAndDeleted()
+        Dim shown As String = SaveShowAndDelete("Loan Types", "Marriage Advance",
+            Sub(f) CType(Field(f, "TxtName"), Control).Text = "Marriage Advance",
+            Function(f) CType(Field(f, "TxtName"), Control).Text)
+        Assert.Equal("Marriage Advance", shown)
+        Assert.Empty(db.Query("HomeCo", "SELECT LoanID FROM LoanMaster WHERE LoanName = 'Marriage Advance'").Rows)
+    End Sub
+
+    <Fact>
+    Public Sub ALeaveTypeIsShownAgainFromTheListAndDeleted()
+        Dim shown As String = SaveShowAndDelete("Leave Types", "Earned Leave",
+            Sub(f)
+                CType(Field(f, "TxtLeaveName"), Control).Text = "Earned Leave"
+                CType(Field(f, "TxtMax"), Control).Text = "15"
+            End Sub,
+            Function(f) CType(Field(f, "TxtLeaveName"), Control).Text & " " & CType(Field(f, "TxtMax"), Control).Text)
+        Assert.Equal("Earned Leave 15.00", shown)
+        Assert.Empty(db.Query("HomeCo", "SELECT LeaveID FROM LeaveMaster WHERE LeaveName = 'Earned Leave'").Rows)
+    End Sub
+End Class
