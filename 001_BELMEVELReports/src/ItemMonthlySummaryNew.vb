@@ -65,14 +65,15 @@ Imports System
         End Set
     End Property
 
-    ''' <summary>A row per month of the period (the first and last cut to the period) with the item's movement in it.</summary>
+    ''' <summary>A row per month of the period (the first and last cut to the period) with the item's movement in it; none where there is no such item (a company without stock items).</summary>
     Private Function GetMonthlyRowCollection(ByVal bInternal As Boolean) As Collection.ItemMonthlySummary.MonthlyRowCollection
         Dim rows As New Collection.ItemMonthlySummary.MonthlyRowCollection
         Dim month As New Date(dtStartDt.Year, dtStartDt.Month, 1)
         While month <= dtEndDt
             Dim first As Date = If(month < dtStartDt, dtStartDt, month)
             Dim last As Date = If(month.AddMonths(1).AddDays(-1) > dtEndDt, dtEndDt, month.AddMonths(1).AddDays(-1))
-            Dim b As DataRow = ReportsCore.modDeclare.GetStockBalances(first, last).Select().First(Function(r) CInt(r("ID")) = DisplayOptions.StockItemID)
+            Dim b As DataRow = ReportsCore.modDeclare.GetStockBalances(first, last).Select().FirstOrDefault(Function(r) CInt(r("ID")) = DisplayOptions.StockItemID)
+            If b Is Nothing Then Return rows
             Dim row As New Collection.ItemMonthlySummary.MonthlyRow With {.Particulars = month.ToString("MMMM yyyy"), .RangeMin = first, .RangeMax = last, .Cols = New Collection.ItemMonthlySummary.ColGroupCollection}
             row.Cols.Add(New Collection.ItemMonthlySummary.ColGroup With {.InwardQty = CDec(b("InQuantity")), .InwardAmount = CDec(b("InAmount")), .OutwardQty = CDec(b("OutQuantity")), .OutwardAmount = CDec(b("OutValue")), .ClosingQty = CDec(b("ClosingQty")), .ClosingAmount = CDec(b("ClosingValue"))})
             rows.Add(row)

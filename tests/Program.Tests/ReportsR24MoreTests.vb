@@ -151,6 +151,15 @@ Public Class ReportsR24MoreTests
     End Sub
 
     <Fact>
+    Public Sub R26OpensWithNoMonthsInACompanyWithoutStockItems()
+        ReportsR24Tests.db.CreateCompanyDatabase("NoItemsCo")
+        ScreenDriving.WithMain(Sub(main)
+                                   OpenGalleryEntry(Of BELMEVEL.UI.ReportForm)(main, Keys.Alt Or Keys.R, "StockItemMonthlySummary")
+                                   Assert.Equal({"Grand Total 0.00 0.00 0.00 0.00"}, ReportsR24Tests.Rows(Grid(main.MdiChildren.OfType(Of frmStockItemMonthlySummary)().Single(), "grd"), Enumerable.Range(1, 7).ToArray()))
+                               End Sub, "NoItemsCo")
+    End Sub
+
+    <Fact>
     Public Sub R30StockAgeingSplitsTheStockOnHandByAgeFirstInFirstOut()
         ReportsR24Tests.WithMain(Sub(main)
                                      Dim report As Form = ReportsR24Tests.Open("StockAgeing")
