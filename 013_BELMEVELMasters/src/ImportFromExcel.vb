@@ -252,9 +252,9 @@ Public Class ImportFromExcel
         End If
         'the list selected on the import form decides which ledger fields are filled
         Dim sEntity As String = ""
-        ' The entity name is read from the active form's combo. If the import form is not the
-        ' active form, sEntity stays "" and none of the Ledger Master fields below are filled.
-        Dim frmImport As frmImportFromExcel = TryCast(Form.ActiveForm, frmImportFromExcel)
+        ' The entity name is read from the open import form's combo (an MDI child is never
+        ' Form.ActiveForm, which is its main window).
+        Dim frmImport As frmImportFromExcel = Application.OpenForms.OfType(Of frmImportFromExcel)().FirstOrDefault()
         If frmImport IsNot Nothing Then sEntity = frmImport.cmbEntity.Text
         'initialise the base object with new instance of class
         'initialsise the starting value of rowcounter, it is incremeted by 1 if database addition is successfull
@@ -341,13 +341,13 @@ Public Class ImportFromExcel
                 Else
                     drLed("OpeningBalance") = 0
                 End If
-                drLed("MajorOBEDate") = Nothing
+                drLed("MajorOBEDate") = DBNull.Value
 
                 'if the opening date cell is not empty then fetch value from activecell nad feed it to drLed
                 If sheet.Rows(RowCounter - 1).Range(1, 12).ExtendedValue IsNot Nothing Then
                     drLed("MajorOBEDate") = CDate(sheet.Rows(RowCounter - 1).Range(1, 12).ExtendedValue)
                 Else
-                    drLed("MajorOBEDate") = Nothing
+                    drLed("MajorOBEDate") = DBNull.Value
                 End If
             End If
             drLed("Active") = True

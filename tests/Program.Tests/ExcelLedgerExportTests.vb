@@ -17,6 +17,7 @@ Partial Public Class MasterDataToolsTests
                                                       CType(Find(f, "cmbGroups"), ComboBox).SelectedValue = 280
                                                       Press(f, Keys.Control Or Keys.A)
                                                   End Sub)
+            db.Execute("ExcelSourceCo", "UPDATE LEDGER SET OpeningBalance = 750, BalanceType = 1 WHERE Name = 'Round Trip Traders'")
             Call New BELMEVEL.Masters.ExportToExcel().CreateLedgerTemplate(ledgers)
             gCompany.Database = "ExcelRoundTripCo"
             OnScreen(WID.Others.Import, Sub(f)
@@ -27,7 +28,7 @@ Partial Public Class MasterDataToolsTests
         Finally
             gCompany.Database = "HomeCo"
         End Try
-        Assert.Equal(1, Count("ExcelRoundTripCo", "SELECT ID FROM LEDGER WHERE Name = 'Round Trip Traders' AND ParentID = 280"))
+        Assert.Equal(1, Count("ExcelRoundTripCo", "SELECT ID FROM LEDGER WHERE Name = 'Round Trip Traders' AND ParentID = 280 AND OpeningBalance = 750 AND BalanceType = 1"))
     End Sub
 
     <Fact>
