@@ -162,12 +162,16 @@ Public Class PayrollGalleryTests
             "INSERT INTO EmployeeMaster (EmployeeID, FullName, AccountNo, DesignationID) SELECT 'B-2', 'Imran Sheikh', 'SB-102', DesignationID FROM Designation WHERE Designation = 'Bank Clerk'",
             "INSERT INTO PaymentHeads (Name, HeadType) VALUES ('Clerk Salary', 0)",
             "INSERT INTO PaymentHeadFormula (PaymentHeadID, FormulaStartDate, ApplyToAll, DesignationID, FormulaType, FixAmount, AttendBased) SELECT h.ID, '2020-01-01', 0, d.DesignationID, 0, 25000, 0 FROM PaymentHeads h, Designation d WHERE h.Name = 'Clerk Salary' AND d.Designation = 'Bank Clerk'")
-        Dim advice As DataTable = Nothing, lines As String() = Nothing
+        Dim advice As DataTable = Nothing, lines As String() = Nothing, page As Drawing.Size
         InMain(Sub(main)
-                   Dim report As DevExpress.XtraReports.UI.XtraReport = CType(Field(OpenFromGallery(main, "Payment Advice"), "report"), BELMEVEL.Payroll.ISmartReport).GetReport()
+                   Dim f As Form = OpenFromGallery(main, "Payment Advice")
+                   Dim report As DevExpress.XtraReports.UI.XtraReport = CType(Field(f, "report"), BELMEVEL.Payroll.ISmartReport).GetReport()
                    advice = report.DataSource.Tables("PaymentAdvice")
                    lines = report.Bands.SelectMany(Function(b) b.Controls).Select(Function(c) c.Text).ToArray()
+                   page = CType(Field(f, "PrintControl1"), Control).Size
                End Sub)
+        ' The preview's page fills the window below its bars.
+        Assert.True(page.Width > 300 AndAlso page.Height > 300, page.ToString())
         Assert.Equal({"Imran Sheikh SB-102 25000", "Pooja Nair SB-101 25000"}, advice.Select("EmpName IN ('Pooja Nair', 'Imran Sheikh')", "EmpName").Select(Function(r) r("EmpName") & " " & r("AccountNo") & " " & CDec(r("Amount")).ToString("0")).ToArray())
         Assert.Contains("Pooja Nair", lines)
         Assert.Contains("SB-102", lines)

@@ -1,7 +1,8 @@
 // Stand-in for DevExpress.XtraPrinting.Control.PrintControl (DevExpress.XtraPrinting): shows
 // the page of its PrintingSystem (a Windows Forms PrintPreviewControl that draws the page
 // itself, fitted to its width or at its Zoom, so that it shows also where no printer is
-// installed); keeps the progress bar and progress reflector that subclasses reach.
+// installed); it fills its parent unless docked otherwise (designers set no place or size for
+// it); keeps the progress bar and progress reflector that subclasses reach.
 using System.Drawing;
 using System.Drawing.Printing;
 using System.Windows.Forms;
@@ -14,6 +15,11 @@ namespace DevExpress.XtraPrinting.Control
         private PrintingSystem printingSystem;
         protected ProgressReflector fProgressReflector = new ProgressReflector();
         protected ProgressBarControl progressBar = new ProgressBarControl();
+
+        public PrintControl()
+        {
+            Dock = DockStyle.Fill;
+        }
 
         public PrintingSystem PrintingSystem
         {
