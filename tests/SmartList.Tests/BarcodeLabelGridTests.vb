@@ -24,7 +24,7 @@ Public Class BarcodeLabelGridTests
 
     <Fact>
     Public Sub TwoRowsAreTickedInTurnAndTheirLabelsMade()
-        db.Execute(Company, "INSERT INTO tblStockItem (Name) VALUES ('Blue Pen')", "INSERT INTO tblStockItem (Name) VALUES ('Red Pencil')", "INSERT INTO tblStockItem (Name) VALUES ('Ink Bottle')")
+        db.Execute(Company, "INSERT INTO tblStockItem (Name, Partnumber) VALUES ('Blue Pen', 'PN-1')", "INSERT INTO tblStockItem (Name, Partnumber) VALUES ('Red Pencil', 'PN-2')", "INSERT INTO tblStockItem (Name, Partnumber) VALUES ('Ink Bottle', 'PN-3')")
         Using f As New frmCustomize
             AddHandler f.FormClosing, Sub(s, e) f.DialogResult = DialogResult.OK
             f.Show()
@@ -34,14 +34,13 @@ Public Class BarcodeLabelGridTests
             For Each name In {"Blue Pen", "Ink Bottle"}
                 ' The user clicks the row's tick box: the grid moves there and ticks it.
                 grid.CurrentCell = grid.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("Name").Value) = name).Cells("IsSelected")
-                grid.CurrentCell.Value = True
+                GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(grid.CurrentCell.ColumnIndex, grid.CurrentCell.RowIndex)})
             Next
             Assert.Equal("Ink Bottle", CStr(grid.CurrentRow.Cells("Name").Value))
             DirectCast(f.Controls.Find("btnOK", True).Single(), Button).PerformClick()
             Dim labels = f.Report.Bands.Single().Controls.Select(Function(c) c.Text).ToList()
-            Assert.Equal(2, labels.Count)
-            Assert.Contains(labels, Function(t) t.EndsWith("Blue Pen"))
-            Assert.Contains(labels, Function(t) t.EndsWith("Ink Bottle"))
+            ' A label reads the item's part number and name (the display fields ITEM.Part_No;ITEM.Name).
+            Assert.Equal({"PN-1  Blue Pen", "PN-3  Ink Bottle"}, labels.OrderBy(Function(t) t).ToArray())
         End Using
     End Sub
 End Class

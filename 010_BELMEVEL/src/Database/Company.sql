@@ -1960,3 +1960,7 @@ GO
 CREATE VIEW VouchersWithOpening AS SELECT VouchersID, VoucherDate, IsCancelled, IsOptional FROM Vouchers
 UNION ALL SELECT -ID, CAST('1900-01-01' AS datetime), 0, 0 FROM LEDGER WHERE OpeningBalance <> 0
 GO
+-- i28: an item's part number is the one typed on the stock item screen (tblStockItem.Partnumber), read by 011
+-- frmCustomize (Tools > Bar Code Printing: the item grid's Part No and the labels, Smart_List_Barcode_GetItems).
+ALTER VIEW ITEM AS SELECT Partnumber AS Part_No, Name FROM tblStockItem
+GO

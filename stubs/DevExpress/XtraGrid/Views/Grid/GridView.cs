@@ -122,7 +122,12 @@ namespace DevExpress.XtraGrid.Views.Grid
                 foreach (GridColumn c in g) parts.Add((string.IsNullOrEmpty(c.Caption) ? c.FieldName : c.Caption) + ": " + Convert.ToString(GetRowCellValue(e.RowIndex, c)));
                 e.Graphics.DrawString(string.Join(", ", parts) + " (" + n + (n == 1 ? " item)" : " items)"), grid.Font, SystemBrushes.ControlText, band.X + 4, band.Y + 3);
             };
-            // A check box's click is posted to its row at once, as the grid's check editor does.
+            // A check box's click is posted to its row at once, as the grid's check editor does:
+            // the click only ticks the box being edited, so its edit is committed here.
+            grid.CellContentClick += delegate
+            {
+                if (grid.MainView == this && grid.IsCurrentCellInEditMode && grid.CurrentCell is DataGridViewCheckBoxCell) grid.CommitEdit(DataGridViewDataErrorContexts.Commit);
+            };
             grid.CellValueChanged += delegate (object s, DataGridViewCellEventArgs e)
             {
                 if (grid.MainView != this || e.RowIndex < 0 || e.ColumnIndex < 0 || !(grid.Rows[e.RowIndex].Cells[e.ColumnIndex] is DataGridViewCheckBoxCell)) return;
