@@ -17,11 +17,12 @@ Imports UtilityLibrary
     ''' rather than off the stock item.
     ''' </summary>
     Public Sub New(ByVal owner As StockItemBatchAllocation, ByVal bLoadAllData As Boolean)
-        MyBase.New(owner)
+        Me.New(owner)
     End Sub
 
+    ''' <summary>The batch's serial numbers are BatchSerialNumbers rows, as a voucher's are (012 frmSerialNo).</summary>
     Public Sub New(ByVal owner As StockItemBatchAllocation)
-        MyBase.New(owner)
+        MyBase.New(owner, "BatchSerialNumbers", "BatchSerialNumbersID")
     End Sub
 
     Public Sub New()
@@ -91,10 +92,10 @@ End Class
     ''' </summary>
     Public Property SerialNo() As String Implements ISerialNo.SerialNo
         Get
-
+            Return CStr(GetColumnValue("Name", ""))
         End Get
         Set(ByVal Value As String)
-
+            SetColumnValue("Name", Value)
         End Set
     End Property
 #End Region
@@ -110,11 +111,14 @@ End Class
 
 #Region "BaseEntity Implementation"
 
+    ''' <summary>Writes the serial number's row under its batch (ID).</summary>
     Public Overrides Sub Save(ByVal ID As Integer)
+        If Row.RowState <> DataRowState.Deleted Then Me("StockItemBatchAllocationID") = ID
+        mView.UpdateBaseView(Me)
     End Sub
 
     Public Overrides Function IsValid() As Boolean
-
+        Return True
     End Function
 
     Private Function InternalIsValid() As Boolean

@@ -1163,6 +1163,12 @@ Imports TPPIAPI
     ''' </summary>
     Public Overrides Sub Save()
         m_view.UpdateBaseView(Me)
+        ' The opening batches (and their serial numbers) taken on the screen are written under the item.
+        If mBatchAllocations Is Nothing Then Return
+        Dim view As StockItemBatchAllocationView = CType(mBatchAllocations, StockItemBatchAllocationView)
+        For Each row As DataRow In view.DataTable.Select("", "", DataViewRowState.CurrentRows Or DataViewRowState.Deleted)
+            CType(view.GetEntity(row), StockItemBatchAllocation).Save(PrimaryKey)
+        Next
     End Sub
 
 
@@ -1307,6 +1313,10 @@ Imports TPPIAPI
     ''' </summary>
     ''' <returns>IStockItemBatchAllocation instance</returns>
     Public Function CreateBatchAllocationsRow() As IStockItemBatchAllocation Implements IStockItem.CreateBatchAllocationsRow
+        Dim view As StockItemBatchAllocationView = CType(BatchAllocations, StockItemBatchAllocationView)
+        Dim ba As New StockItemBatchAllocation(view, view.CreateRow())
+        view.AddRow(ba.Row)
+        Return ba
     End Function
     Private mBatchAllocations As IStockItemBatchAllocationView
     '<CreateStockItemBatchView>
@@ -1315,6 +1325,8 @@ Imports TPPIAPI
     ''' </summary>
     <DescriptionAttribute("StockItemBatchAllocation")> Public ReadOnly Property BatchAllocations() As IStockItemBatchAllocationView Implements IStockItem.BatchAllocations
         Get
+            If mBatchAllocations Is Nothing Then mBatchAllocations = New StockItemBatchAllocationView(Me)
+            Return mBatchAllocations
         End Get
     End Property
 #End Region

@@ -135,8 +135,26 @@ Public Class StockItemBatchAllocation
         End Get
     End Property
 
+    ''' <summary>A new serial number of the batch, kept in its view until the batch is saved.</summary>
     Public Function CreateSerialNoRow() As ISerialNo Implements IStockItemBatchAllocation.CreateSerialNoRow
-        Return New SerialNo(CType(SerialNo, SerialNoView))
+        Dim view As SerialNoView = CType(SerialNo, SerialNoView)
+        Dim sn As New BELMEVEL.Masters.SerialNo(view, view.CreateRow())
+        view.AddRow(sn.Row)
+        Return sn
+    End Function
+
+    ''' <summary>Writes the batch's row under its item (parentId), then its serial numbers under the batch.</summary>
+    Public Overrides Sub Save(ByVal parentId As Integer)
+        If Row.RowState <> DataRowState.Deleted Then Me("StockItemID") = parentId
+        m_view.UpdateBaseView(Me)
+        If mSerialNo Is Nothing Then Return
+        For Each sn As DataRow In mSerialNo.DataTable.Select("", "", DataViewRowState.Added Or DataViewRowState.ModifiedCurrent Or DataViewRowState.Deleted)
+            CType(mSerialNo.GetEntity(sn), BaseChildEntity).Save(PrimaryKey)
+        Next
+    End Sub
+
+    Public Overrides Function IsValid() As Boolean
+        Return True
     End Function
 
     Public ReadOnly Property AttributeDetails() As IStockItemBatchAllocationAttributeDetailsView Implements IStockItemBatchAllocation.AttributeDetails
@@ -147,5 +165,26 @@ Public Class StockItemBatchAllocation
 
     Public Function CreateAttributeDetailsRow() As IStockItemBatchAllocationAttributeDetails Implements IStockItemBatchAllocation.CreateAttributeDetailsRow
         Return Nothing
+    End Function
+End Class
+
+''' <summary>The opening batches of a stock item: its StockItemBatchAllocation rows (StockItemID).</summary>
+<Serializable()> _
+Public Class StockItemBatchAllocationView
+    Inherits BaseChildView
+    Implements IStockItemBatchAllocationView
+
+    Public Sub New(ByVal owner As StockItem)
+        MyBase.New(owner, "StockItemBatchAllocation", "ID")
+    End Sub
+
+    Public Overrides ReadOnly Property OwnerEntityFieldName() As String
+        Get
+            Return "StockItemID"
+        End Get
+    End Property
+
+    Protected Overrides Function GetEntityFromDataRow(ByVal row As DataRow) As IBaseEntity
+        Return New StockItemBatchAllocation(Me, row)
     End Function
 End Class

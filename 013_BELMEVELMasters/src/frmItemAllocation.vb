@@ -110,7 +110,7 @@ End Structure
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     ''' -----------------------------------------------------------------
-    Private Sub frmItemAllocationNEW_Accept(ByVal sender As Object, ByRef e As System.ComponentModel.CancelEventArgs)
+    Private Sub frmItemAllocationNEW_Accept(ByVal sender As Object, ByRef e As System.ComponentModel.CancelEventArgs) Handles MyBase.Accept
         Try
             ' AcceptScreen may set e.Cancel. The copies into columns 2 (Extra) and 3 (Godown) run
             ' only when the accept still stands.
@@ -118,6 +118,7 @@ End Structure
             If Not e.Cancel Then
                 CopyToOtherRowsAllocationAttribute(grd, 2)
                 CopyToOtherRowsAllocationAttributeScheme(grd, 3)
+                GetBatchAllocations()
             End If
         Catch ex As Exception
             log.Error(ex)
@@ -276,6 +277,16 @@ End Structure
 
     Private Sub GridLoad()
         Try
+            ' The columns (ITEM_ECOL), captioned in the header row; an opening allocation uses no units, so Extra holds the batch.
+            grd.ColCount = ITEM_ECOL.Amount
+            Dim captions() As String = {"", "", "Batch", "Godown", "Mfg. Date", "Expiry Date", "Quantity", "Billed Qty", "Rate", "Per", "Disc %", "Amount"}
+            For iCol As Integer = ITEM_ECOL.Extra To ITEM_ECOL.Amount
+                grd(0, iCol).Text = captions(iCol)
+            Next
+            grd.ColWidths.SetSize(1, 0)
+            For Each iCol As Integer In New Integer() {ITEM_ECOL.BilledQty, ITEM_ECOL.Per, ITEM_ECOL.Discount}
+                grd.ColWidths.SetSize(iCol, 0)
+            Next
             ' Data is loaded before the styling calls, which work on the loaded rows.
             grd_LoadData(grd, UnitAllocationDataTable)
 
@@ -410,6 +421,7 @@ End Structure
             ExistingBatchDetailsFillInGrid(Me, grd, "Batch Name", 2)
             ExistingBatchDetailsFillInGrid(Me, grd, "Expiry Date", 3)
             ExistingBatchDetailsFillInGrid(Me, grd, "Manufacturing Date", 4)
+            FillBatchAllocations()
 
 
         Catch ex As Exception
@@ -443,7 +455,9 @@ End Structure
     ''' <remarks></remarks>
     Private Sub AutoFillQuantity(ByVal currentRow As Integer)
         Try
-
+            grd(currentRow, ITEM_ECOL.Godown).Text = GodownName(0)
+            grd(currentRow, ITEM_ECOL.ActualQty).Text = Quantity.ToString("0.####")
+            grd(currentRow, ITEM_ECOL.Rate).Text = Rate.ToString("0.00")
 
             If grd.RowCount < 3 Then
                 Exit Sub
@@ -935,6 +949,65 @@ End Structure
         Catch ex As Exception
             log.Error(ex)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' The opening batches of the item (StockItem.BatchAllocations), one row each, and a blank row for one more;
+    ''' with none yet, the first row holds the opening quantity and rate in the main location (AutoFillQuantity).
+    ''' </summary>
+    Private Sub FillBatchAllocations()
+        FillGodownsDataTable()
+        Dim view As BaseView = CType(StockItem.BatchAllocations, BaseView)
+        batches = view.DataTable.Select().Select(Function(r) CType(view.GetEntity(r), IStockItemBatchAllocation)).ToList()
+        grd.RowCount = Math.Max(batches.Count, 1) + 1
+        For iRow As Integer = 1 To grd.RowCount
+            For Each iCol As Integer In New Integer() {ITEM_ECOL.Extra, ITEM_ECOL.Godown, ITEM_ECOL.ActualQty, ITEM_ECOL.Rate, ITEM_ECOL.Amount}
+                grd(iRow, iCol).ReadOnly = False
+                grd(iRow, iCol).BackColor = clrEditableCell
+            Next
+            StyleExpiryDateColumn(iRow, ITEM_ECOL.ExpiryDate, True)
+            StyleManufacturingDateColumn(iRow, ITEM_ECOL.ManufactureDate, True)
+            If iRow > batches.Count Then Continue For
+            Dim ba As IStockItemBatchAllocation = batches(iRow - 1)
+            grd(iRow, ITEM_ECOL.Extra).Text = ba.Batch
+            grd(iRow, ITEM_ECOL.Godown).Text = GodownName(CInt(CType(ba, BaseEntity)("GodownID")))
+            If CType(ba, BaseEntity)("ManufacturingDate") IsNot Nothing Then grd(iRow, ITEM_ECOL.ManufactureDate).Text = ba.ManufacturingDate.ToShortDateString()
+            If CType(ba, BaseEntity)("ExpiryDate") IsNot Nothing Then grd(iRow, ITEM_ECOL.ExpiryDate).Text = ba.ExpiryDate.ToShortDateString()
+            grd(iRow, ITEM_ECOL.ActualQty).Text = ba.OpeningBalance.ToString("0.####")
+            grd(iRow, ITEM_ECOL.Rate).Text = ba.OpeningRate.ToString("0.00")
+            grd(iRow, ITEM_ECOL.Amount).Text = ba.OpeningValue.ToString("0.00")
+        Next
+        If batches.Count = 0 Then AutoFillQuantity(1)
+    End Sub
+
+    ''' <summary>The batches shown in the grid, row n holding batches(n - 1).</summary>
+    Private batches As List(Of IStockItemBatchAllocation)
+
+    ''' <summary>The name of the godown whose key is id (dtGodown).</summary>
+    Private Function GodownName(ByVal id As Integer) As String
+        Dim found() As DataRow = dtGodown.Select("GodownId = " & id)
+        Return If(found.Length = 0, "", CStr(found(0)("Name")))
+    End Function
+
+    ''' <summary>
+    ''' Accept: each grid row with a quantity becomes (or alters) an opening batch of the item; a row emptied removes its
+    ''' batch. A blank batch is the primary batch, a blank or unknown godown the main location; the amount is quantity x rate when left blank.
+    ''' </summary>
+    Private Sub GetBatchAllocations()
+        For iRow As Integer = 1 To grd.RowCount
+            Dim qty As Decimal = CDec(Val(grd(iRow, ITEM_ECOL.ActualQty).Text))
+            If iRow <= batches.Count AndAlso qty = 0 Then CType(batches(iRow - 1), BaseEntity).Row.Delete()
+            If qty = 0 Then Continue For
+            Dim ba As IStockItemBatchAllocation = If(iRow <= batches.Count, batches(iRow - 1), StockItem.CreateBatchAllocationsRow())
+            ba.Batch = If(grd(iRow, ITEM_ECOL.Extra).Text = "", Constants.PrimaryBatch, grd(iRow, ITEM_ECOL.Extra).Text)
+            Dim godown() As DataRow = dtGodown.Select("Name = '" & grd(iRow, ITEM_ECOL.Godown).Text.Replace("'", "''") & "'")
+            CType(ba, BaseEntity)("GodownID") = If(godown.Length = 0, 0, godown(0)("GodownId"))
+            If IsDate(grd(iRow, ITEM_ECOL.ManufactureDate).Text) Then ba.ManufacturingDate = CDate(grd(iRow, ITEM_ECOL.ManufactureDate).Text)
+            If IsDate(grd(iRow, ITEM_ECOL.ExpiryDate).Text) Then ba.ExpiryDate = CDate(grd(iRow, ITEM_ECOL.ExpiryDate).Text)
+            ba.OpeningBalance = qty
+            ba.OpeningRate = CDec(Val(grd(iRow, ITEM_ECOL.Rate).Text))
+            ba.OpeningValue = If(grd(iRow, ITEM_ECOL.Amount).Text = "", qty * ba.OpeningRate, CDec(Val(grd(iRow, ITEM_ECOL.Amount).Text)))
+        Next
     End Sub
 
     Public Sub FillBatchDetails()

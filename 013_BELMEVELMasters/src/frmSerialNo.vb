@@ -38,7 +38,14 @@ Public Class frmSerialNo
     ''' just read it.
     ''' </summary>
     Public Sub FillSerialNos(ByRef BA As IStockItemBatchAllocation)
-
+        OwnerBA = BA
+        If grd.ColCount < eCOL.Name Then Return
+        Dim view As BaseView = CType(BA.SerialNo, BaseView)
+        Dim rows() As DataRow = view.DataTable.Select()
+        If grd.RowCount < iStartRow + rows.Length - 1 Then grd.RowCount = iStartRow + rows.Length - 1
+        For i As Integer = 0 To rows.Length - 1
+            grd(iStartRow + i, eCOL.Name).Text = CType(view.GetEntity(rows(i)), ISerialNo).SerialNo
+        Next
     End Sub
 #End Region
 
@@ -51,8 +58,14 @@ Public Class frmSerialNo
     Public Function GetSerialNos() As IBaseEntity
 
     End Function
+    ''' <summary>The batch's serial numbers become the numbers in the grid (its earlier ones are removed).</summary>
     Public Sub GetSerialNos(ByRef BA As IStockItemBatchAllocation)
-
+        For Each row As DataRow In CType(BA.SerialNo, BaseView).DataTable.Select()
+            row.Delete()
+        Next
+        For iRow As Integer = iStartRow To grd.RowCount
+            If grd(iRow, eCOL.Name).Text.Trim() <> "" Then BA.CreateSerialNoRow().SerialNo = grd(iRow, eCOL.Name).Text.Trim()
+        Next
     End Sub
 
 
@@ -78,7 +91,7 @@ Public Class frmSerialNo
 
     Private Sub frmSerialNo_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         GridLoad()
-
+        If OwnerBA IsNot Nothing Then FillSerialNos(OwnerBA)
     End Sub
 
     Private Sub frmSerialNo_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)

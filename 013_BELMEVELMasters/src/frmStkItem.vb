@@ -1386,13 +1386,34 @@ Partial Public Class frmStkItem
         Dim f As New frmSerialNo
         f.Qty = CInt(Val(txtQuantity.Text))
         f.ItemName = txtName.Text
-        Return f.ShowDialog(Me) = DialogResult.OK
+        f.FillSerialNos(OpeningBatch())
+        If f.ShowDialog(Me) <> DialogResult.OK Then Return False
+        MapSerialNo(f)
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' The opening batch the serial numbers belong to: the item's first opening batch, or (with none) the primary batch
+    ''' holding the whole opening quantity in the main location.
+    ''' </summary>
+    Private Function OpeningBatch() As IStockItemBatchAllocation
+        Dim view As BaseView = CType(stockItem.BatchAllocations, BaseView)
+        Dim rows() As DataRow = view.DataTable.Select()
+        If rows.Length > 0 Then Return CType(view.GetEntity(rows(0)), IStockItemBatchAllocation)
+        Dim ba As IStockItemBatchAllocation = stockItem.CreateBatchAllocationsRow()
+        ba.Batch = Constants.PrimaryBatch
+        CType(ba, BaseEntity)("GodownID") = 0
+        ba.OpeningBalance = CDec(Val(txtQuantity.Text))
+        ba.OpeningRate = CDec(Val(txtOpRate.Text))
+        ba.OpeningValue = CDec(Val(txtRateValue.Text))
+        Return ba
     End Function
 #End Region
 
 #Region " MapSerialNo "
-    Private Sub MapSerialNo()
-
+    ''' <summary>The serial numbers typed go to the opening batch, saved with the item.</summary>
+    Private Sub MapSerialNo(ByVal f As frmSerialNo)
+        f.GetSerialNos(OpeningBatch())
     End Sub
 #End Region
 

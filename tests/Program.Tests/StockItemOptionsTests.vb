@@ -1,0 +1,47 @@
+''' <summary>The stock item screen's options (013 frmStkItem): what their dialogs take is stored with the item and shown again.</summary>
+Partial Public Class StockItemDialogsTests
+
+    ''' <summary>Tabs off the opening quantity of item, handing each dialog that opens to onDialog and pressing its OK.</summary>
+    Private Shared Sub TabOffOpeningQuantity(ByVal item As Form, ByVal onDialog As Action(Of Form))
+        DialogsOpenedBy(item, "txtQuantity_ProcessTabKey", New Object() {True}, Sub(d)
+                                                                                   onDialog(d)
+                                                                                   CType(Field(d, "ButtonOK"), Button).PerformClick()
+                                                                               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OpeningBatchesAndSerialNumbersAreStoredAndShownAgain()
+        WithNewItem(Sub(item)
+                        CType(Field(item, "txtName"), Control).Text = "Copper Coil"
+                        CType(Field(item, "txtQuantity"), Control).Text = "3"
+                        CType(Field(item, "txtOpRate"), Control).Text = "10"
+                        CType(Field(item, "chkMaintainBatch"), CheckBox).Checked = True
+                        CType(Field(item, "chkTrackSerialNumbers"), CheckBox).Checked = True
+                        TabOffOpeningQuantity(item, Sub(d)
+                                                        Dim g As GridExtensions.DataEntryGrid = CType(Field(d, "grd"), GridExtensions.DataEntryGrid)
+                                                        If d.GetType().Name = "frmItemAllocation" Then
+                                                            Assert.Equal("Batch", g(0, 2).Text)
+                                                            g(1, 2).Text = "B1" : g(1, 6).Text = "2"
+                                                            g(2, 2).Text = "B2" : g(2, 6).Text = "1" : g(2, 8).Text = "12"
+                                                        Else
+                                                            For r As Integer = 1 To 3 : g(r, 2).Text = "CC-" & r : Next
+                                                        End If
+                                                    End Sub)
+                        item.GetType().GetMethod("ProcessCmdKey", Flags).Invoke(item, New Object() {New Message, Keys.Control Or Keys.A})
+                        item.Close()
+                        Dim id As Integer = CInt(db.Query("HomeCo", "SELECT ID FROM tblStockItem WHERE Name = 'Copper Coil'").Rows(0)(0))
+                        Dim stored = db.Query("HomeCo", "SELECT Batch, GodownID, OpeningBalance, OpeningValue FROM StockItemBatchAllocation WHERE StockItemID = " & id & " ORDER BY Batch").Rows.Cast(Of DataRow)().Select(Function(r) String.Join("/", r.ItemArray.Select(Function(v) If(TypeOf v Is String, v, CDec(v).ToString("0.##"))))).ToArray()
+                        Assert.Equal(New String() {"B1/0/2/20", "B2/0/1/12"}, stored)
+                        Dim serials = db.Query("HomeCo", "SELECT s.Name FROM BatchSerialNumbers s JOIN StockItemBatchAllocation b ON b.ID = s.StockItemBatchAllocationID WHERE b.StockItemID = " & id & " ORDER BY s.Name").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray()
+                        Assert.Equal(New String() {"CC-1", "CC-2", "CC-3"}, serials)
+                        Call New BELMEVEL.Masters.MasterFactory().Show(BELMEVEL.WID.Masters.Inventory.StockItems, BELMEVEL.eSaveModeType.Alter, id)
+                        Dim again As Form = BELMEVEL.UI.MDIMain.DefInstance.MdiChildren.Single(Function(f) f.GetType().Name = "frmStkItem")
+                        Dim shown As New List(Of String)
+                        TabOffOpeningQuantity(again, Sub(d)
+                                                         Dim g As GridExtensions.DataEntryGrid = CType(Field(d, "grd"), GridExtensions.DataEntryGrid)
+                                                         For r As Integer = 1 To 2 : shown.Add(g(r, 2).Text) : Next
+                                                     End Sub)
+                        Assert.Equal(New String() {"B1", "B2", "CC-1", "CC-2"}, shown.ToArray())
+                    End Sub)
+    End Sub
+End Class
