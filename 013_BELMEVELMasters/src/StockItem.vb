@@ -1163,11 +1163,12 @@ Imports TPPIAPI
     ''' </summary>
     Public Overrides Sub Save()
         m_view.UpdateBaseView(Me)
-        ' The opening batches (and their serial numbers) taken on the screen are written under the item.
-        If mBatchAllocations Is Nothing Then Return
-        Dim view As StockItemBatchAllocationView = CType(mBatchAllocations, StockItemBatchAllocationView)
-        For Each row As DataRow In view.DataTable.Select("", "", DataViewRowState.CurrentRows Or DataViewRowState.Deleted)
-            CType(view.GetEntity(row), StockItemBatchAllocation).Save(PrimaryKey)
+        ' The opening batches (and their serial numbers) and the default ledgers taken on the screen are written under the item.
+        For Each view As BaseView In New BaseView() {CType(mBatchAllocations, BaseView), CType(mDefaultLedgerList, BaseView)}
+            If view Is Nothing Then Continue For
+            For Each row As DataRow In view.DataTable.Select("", "", DataViewRowState.CurrentRows Or DataViewRowState.Deleted)
+                CType(view.GetEntity(row), BaseChildEntity).Save(PrimaryKey)
+            Next
         Next
     End Sub
 
@@ -1276,6 +1277,13 @@ Imports TPPIAPI
     ''' </summary>
     ''' <returns>IStockItemDefaultLedgerList instance</returns>
     Public Function CreateDefaultLedgerListRow() As IStockItemDefaultLedgerList Implements IStockItem.CreateDefaultLedgerListRow
+        Dim view As StockItemDefaultLedgerListView = CType(DefaultLedgerList, StockItemDefaultLedgerListView)
+        Dim row As New StockItemDefaultLedgerList(view, view.CreateRow())
+        ' A new row takes the table's defaults (its ledger not taken from the item, no tax classification).
+        row("LEDGER_FROM_ITEM") = False
+        row("TAX_CLASSIFICATION") = 0
+        view.AddRow(row.Row)
+        Return row
     End Function
     Private mDefaultLedgerList As IStockItemDefaultLedgerListView
     '<CreateStockItemDefaultLedgersView>
@@ -1285,6 +1293,8 @@ Imports TPPIAPI
     <DescriptionAttribute("StockItemDefaultLedgerList")> _
     Public ReadOnly Property DefaultLedgerList() As IStockItemDefaultLedgerListView Implements IStockItem.DefaultLedgerList
         Get
+            If mDefaultLedgerList Is Nothing Then mDefaultLedgerList = New StockItemDefaultLedgerListView(Me)
+            Return mDefaultLedgerList
         End Get
     End Property
 #End Region

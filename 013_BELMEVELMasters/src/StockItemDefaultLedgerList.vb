@@ -26,7 +26,7 @@ Public Class StockItemDefaultLedgerList
 
 #Region "Constructors"
     Public Sub New(ByVal _view As StockItemDefaultLedgerListView, ByVal row As DataRow)
-        MyBase.New(_view)
+        MyBase.New(_view, row)
     End Sub
     Public Sub New(ByVal _view As StockItemDefaultLedgerListView)
         MyBase.New(_view)
@@ -40,12 +40,13 @@ Public Class StockItemDefaultLedgerList
             Return Me.GetView
         End Get
     End Property
+    ''' <summary>A sales ledger of the item (ListType 2) or a purchase one (ListType 3), as LoadData reads them.</summary>
     Public Property Sales() As Boolean Implements IStockItemDefaultLedgerList.Sales
         Get
-            Return Me._Sales
+            Return CInt(GetColumnValue("ListType", 3)) = 2
         End Get
         Set(ByVal Value As Boolean)
-            Me._Sales = Value
+            SetColumnValue("ListType", If(Value, 2, 3))
         End Set
     End Property
     Public Property LedgerFromItem() As Boolean Implements IStockItemDefaultLedgerList.LedgerFromItem
@@ -58,10 +59,10 @@ Public Class StockItemDefaultLedgerList
     End Property
     Public Property Percentage() As Double Implements IStockItemDefaultLedgerList.Percentage
         Get
-            Return Me._Percentage
+            Return CDbl(GetColumnValue("Percentage", 0.0))
         End Get
         Set(ByVal Value As Double)
-            Me._Percentage = Value
+            SetColumnValue("Percentage", Value)
         End Set
     End Property
     Public Property RemoveZeroEntries() As Boolean Implements IStockItemDefaultLedgerList.RemoveZeroEntries
@@ -98,10 +99,11 @@ Public Class StockItemDefaultLedgerList
     End Property
     Public Property Ledger() As ILedger Implements IStockItemDefaultLedgerList.Ledger
         Get
-            Return Me._Ledger
+            If GetColumnValue("LedgerID") Is Nothing Then Return Nothing
+            Return CType(New LedgerView().GetByPrimaryKey(CInt(GetColumnValue("LedgerID"))), ILedger)
         End Get
         Set(ByVal Value As ILedger)
-            Me._Ledger = Value
+            SetColumnValue("LedgerID", If(Value Is Nothing, Nothing, CObj(Value.PrimaryKey)))
         End Set
     End Property
     '************* Private Properties ******************
@@ -184,6 +186,8 @@ Public Class StockItemDefaultLedgerList
     'Desc : Save the record
     '********************************************************************************
     Private Function InternalSave(ByVal OwnerID As Integer) As Boolean
+        If Row.RowState <> DataRowState.Deleted Then Me("StockItemID") = OwnerID
+        mView.UpdateBaseView(Me)
         Return True
     End Function
 #End Region 'IBaseChildEntity Properties and Methods
@@ -354,22 +358,20 @@ Public Class StockItemDefaultLedgerListView
     ''' StockItemDefaultLedgerList.
     ''' </summary>
     Public Sub New(ByVal owner As StockItem, ByVal bLoadAllData As Boolean)
-        MyBase.New(owner, Nothing, Nothing)
+        Me.New(owner)
     End Sub
     Public Sub New(ByVal owner As StockItem)
-        MyBase.New(owner, Nothing, Nothing)
+        MyBase.New(owner, "StockItemDefaultLedgerList", "ID")
     End Sub
     Public Sub New()
         MyBase.New(Nothing, Nothing, Nothing)
     End Sub
 #End Region 'Constructors
 #Region "Overriden Methods"
-    ''' <summary>
-    ''' No owner field name is given to the base view.
-    ''' </summary>
+    ''' <summary>The item's default ledgers are the rows of its StockItemID.</summary>
     Public Overrides ReadOnly Property OwnerEntityFieldName() As String
         Get
-            Return Nothing
+            Return "StockItemID"
         End Get
     End Property
 #End Region 'Overriden Methods

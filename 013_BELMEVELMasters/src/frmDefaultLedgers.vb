@@ -87,10 +87,45 @@ Partial Friend Class frmDefaultLedgers
 #End Region
 
 #Region "Default Ledgers"
+    ''' <summary>The item whose default ledgers the grids show: sales ones in grd, purchase ones in grd1.</summary>
+    Private stockItem As IStockItem
+
     Public Sub FillDefaultLedger(ByRef SI As IStockItem)
+        stockItem = SI
     End Sub
 
+    ''' <summary>OK: the item's default ledgers become the rows of the two grids (a ledger and its percentage).</summary>
     Public Sub GetDefaultLedger(ByRef SI As IStockItem)
+        If DialogResult <> DialogResult.OK Then Return
+        For Each row As DataRow In CType(SI.DefaultLedgerList, BaseView).DataTable.Select()
+            row.Delete()
+        Next
+        For Each g As GridExtensions.DataEntryGrid In New GridExtensions.DataEntryGrid() {grd, grd1}
+            For iRow As Integer = iStartRow To g.RowCount
+                Dim found As DataTable = New DBMisc().GetDataTableSQL("SELECT ID FROM LEDGER WHERE Name = @p0", Trim(g.GetCellText(iRow, ECOL.LedgerName)))
+                If found.Rows.Count = 0 Then Continue For
+                Dim entry As IStockItemDefaultLedgerList = SI.CreateDefaultLedgerListRow()
+                entry.Sales = g Is grd
+                entry.Ledger = CType(New LedgerView().GetByPrimaryKey(CInt(found.Rows(0)(0))), ILedger)
+                entry.Percentage = Val(g.GetCellText(iRow, ECOL.Percentage))
+            Next
+        Next
+    End Sub
+
+    ''' <summary>One row per default ledger of the item in its grid, and blank rows for more.</summary>
+    Private Sub FillDefaultLedgerRows()
+        Dim view As BaseView = CType(stockItem.DefaultLedgerList, BaseView)
+        For Each g As GridExtensions.DataEntryGrid In New GridExtensions.DataEntryGrid() {grd, grd1}
+            Dim entries = view.DataTable.Select().Select(Function(r) CType(view.GetEntity(r), IStockItemDefaultLedgerList)).Where(Function(e) e.Sales = (g Is grd)).ToList()
+            g.RowCount = iStartRow + entries.Count + 2
+            For iRow As Integer = 1 To iStartRow - 1
+                g.RowHeights(iRow) = 0
+            Next
+            For i As Integer = 0 To entries.Count - 1
+                g.SetCellCurrentValue(iStartRow + i, ECOL.LedgerName, If(entries(i).Ledger Is Nothing, "", entries(i).Ledger.Name))
+                g.SetCellCurrentValue(iStartRow + i, ECOL.Percentage, entries(i).Percentage)
+            Next
+        Next
     End Sub
 
     Public Sub FillDefaultLedger(ByRef SIA As IItemAttribute)
@@ -135,7 +170,10 @@ Partial Friend Class frmDefaultLedgers
 
 #Region "FormEvents"
 
-    Private Sub frmDefaultLedgers_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmDefaultLedgers_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GridLoad(grd, "Sales")
+        GridLoad(grd1, "Purchase")
+        If stockItem IsNot Nothing Then FillDefaultLedgerRows()
     End Sub
 
     Private Sub frmDefaultLedgers_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
@@ -154,6 +192,10 @@ Partial Friend Class frmDefaultLedgers
     ''' </summary>
     Private Sub GridLoad(ByRef GrdName As GridExtensions.DataEntryGrid, Optional ByVal ItemName As String = "")
         With GrdName
+            .ColCount = ECOL.PercentageSymbol
+            .SetColWidth(1, 0)
+            .SetColWidth(2, 0)
+            .SetColWidth(ECOL.VatClass, 0)
 
             ' The ID column is kept for the row key but not shown: its width is 0 and it is
             ' hidden.
@@ -161,7 +203,7 @@ Partial Friend Class frmDefaultLedgers
             .SetColWidth(ECOL.ID, 0)
             .SetColVisible(ECOL.ID, False)
 
-            .SetColHeaderText(ECOL.LEDGERNAME, "Ledger Name")
+            .SetColHeaderText(ECOL.LEDGERNAME, If(ItemName = "", "Ledger Name", ItemName & " Ledger"))
             .SetColWidth(ECOL.LEDGERNAME, 130)
             .SetColCharacter(ECOL.LEDGERNAME, 4)
 

@@ -44,4 +44,34 @@ Partial Public Class StockItemDialogsTests
                         Assert.Equal(New String() {"B1", "B2", "CC-1", "CC-2"}, shown.ToArray())
                     End Sub)
     End Sub
+
+    <Fact>
+    Public Sub DefaultLedgersAreStoredAndShownAgain()
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Tin Sales', 230)", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Tin Purchases', 270)")
+        Dim ledgers = db.Query("HomeCo", "SELECT ID, Name FROM LEDGER WHERE Name LIKE 'Tin %' ORDER BY Name DESC").Rows.Cast(Of DataRow)().ToArray()
+        WithNewItem(Sub(item)
+                        CType(Field(item, "txtName"), Control).Text = "Tin Plate"
+                        Dim tick As CheckBox = CType(Field(item, "chkSpecifyDefaultLedgers"), CheckBox)
+                        tick.Checked = True
+                        DialogsOpenedBy(item, "chkSpecifyDefaultLedgers_Click", New Object() {Nothing, EventArgs.Empty}, Sub(d)
+                                                                                                                             CType(Field(d, "grd"), GridExtensions.DataEntryGrid)(4, 4).Text = CStr(ledgers(0)("Name"))
+                                                                                                                             CType(Field(d, "grd"), GridExtensions.DataEntryGrid)(4, 6).Text = "100"
+                                                                                                                             CType(Field(d, "grd1"), GridExtensions.DataEntryGrid)(4, 4).Text = CStr(ledgers(1)("Name"))
+                                                                                                                             CType(Field(d, "ButtonOK"), Button).PerformClick()
+                                                                                                                         End Sub)
+                        item.GetType().GetMethod("ProcessCmdKey", Flags).Invoke(item, New Object() {New Message, Keys.Control Or Keys.A})
+                        item.Close()
+                        Dim id As Integer = CInt(db.Query("HomeCo", "SELECT ID FROM tblStockItem WHERE Name = 'Tin Plate'").Rows(0)(0))
+                        Dim stored = db.Query("HomeCo", "SELECT ListType, LedgerID, Percentage FROM StockItemDefaultLedgerList WHERE StockItemID = " & id & " ORDER BY ListType").Rows.Cast(Of DataRow)().Select(Function(r) String.Join("/", r.ItemArray.Select(Function(v) CDec(v).ToString("0")))).ToArray()
+                        Assert.Equal(New String() {"2/" & ledgers(0)("ID") & "/100", "3/" & ledgers(1)("ID") & "/0"}, stored)
+                        Call New BELMEVEL.Masters.MasterFactory().Show(BELMEVEL.WID.Masters.Inventory.StockItems, BELMEVEL.eSaveModeType.Alter, id)
+                        Dim again As Form = BELMEVEL.UI.MDIMain.DefInstance.MdiChildren.Single(Function(f) f.GetType().Name = "frmStkItem")
+                        Dim shown As New List(Of String)
+                        DialogsOpenedBy(again, "chkSpecifyDefaultLedgers_Click", New Object() {Nothing, EventArgs.Empty}, Sub(d)
+                                                                                                                              shown.Add(CType(Field(d, "grd"), GridExtensions.DataEntryGrid)(4, 4).Text)
+                                                                                                                              shown.Add(CType(Field(d, "grd1"), GridExtensions.DataEntryGrid)(4, 4).Text)
+                                                                                                                          End Sub)
+                        Assert.Equal(New String() {CStr(ledgers(0)("Name")), CStr(ledgers(1)("Name"))}, shown.ToArray())
+                    End Sub)
+    End Sub
 End Class

@@ -1951,11 +1951,14 @@ FROM AccountingAllocations a JOIN Vouchers v ON v.VouchersID = a.VouchersID LEFT
  LEFT JOIN tblTender td ON td.ID = (SELECT MIN(x.ID) FROM tblTender x WHERE x.LedgerID = a.LedgerID) LEFT JOIN tblCurrency c ON c.Currency_ID = td.CurrencyID
 WHERE v.EntityType = 'POSInvoice' AND a.DeemedPositive = 1 AND v.IsCancelled = 0
 GO
--- i24b (013 frmStkItem's opening quantity: frmItemAllocation writes a stock item's opening batches through
+-- i24b (013 frmStkItem: the opening quantity: frmItemAllocation writes a stock item's opening batches through
 -- StockItem.BatchAllocations (StockItemBatchAllocation rows, GodownID 0 the main location) and frmSerialNo
 -- their serial numbers through StockItemBatchAllocation.SerialNo (BatchSerialNumbers, as a voucher's are)).
 CREATE TABLE StockItemBatchAllocation (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, StockItemID int NULL, Batch nvarchar(255) NULL, GodownID int NULL, ExpiryDate datetime NULL, ManufacturingDate datetime NULL, ExpiryPeriod nvarchar(50) NULL,
  OpeningBalance decimal(18,4) NULL, OpeningBalance_Unit2 decimal(18,4) NULL, OpeningBalance_Unit3 decimal(18,4) NULL, HAS_ADDITIONAL_UNIT bit NULL, OpeningRate decimal(18,4) NULL, OpeningValue decimal(18,4) NULL)
 GO
 ALTER TABLE BatchSerialNumbers ADD StockItemBatchAllocationID int NULL
+GO
+-- 013 frmDefaultLedgers: a stock item's default ledger (StockItemDefaultLedgerList.Ledger) and its percentage.
+ALTER TABLE StockItemDefaultLedgerList ADD LedgerID int NULL, Percentage float NULL
 GO
