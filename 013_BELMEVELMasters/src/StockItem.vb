@@ -1164,7 +1164,7 @@ Imports TPPIAPI
     Public Overrides Sub Save()
         m_view.UpdateBaseView(Me)
         ' The opening batches (and their serial numbers) and the default ledgers taken on the screen are written under the item.
-        For Each view As BaseView In New BaseView() {CType(mBatchAllocations, BaseView), CType(mDefaultLedgerList, BaseView)}
+        For Each view As BaseView In New BaseView() {CType(mBatchAllocations, BaseView), CType(mDefaultLedgerList, BaseView), mStandardRates}
             If view Is Nothing Then Continue For
             For Each row As DataRow In view.DataTable.Select("", "", DataViewRowState.CurrentRows Or DataViewRowState.Deleted)
                 CType(view.GetEntity(row), BaseChildEntity).Save(PrimaryKey)
@@ -1295,6 +1295,17 @@ Imports TPPIAPI
         Get
             If mDefaultLedgerList Is Nothing Then mDefaultLedgerList = New StockItemDefaultLedgerListView(Me)
             Return mDefaultLedgerList
+        End Get
+    End Property
+#End Region
+
+#Region "StandardRates"
+    <NonSerialized()> Private mStandardRates As ItemStandardRateView
+    ''' <summary>The item's standard cost and selling price (frmStandardRate), as the vouchers read them.</summary>
+    Public ReadOnly Property StandardRates() As ItemStandardRateView
+        Get
+            If mStandardRates Is Nothing Then mStandardRates = New ItemStandardRateView(Me)
+            Return mStandardRates
         End Get
     End Property
 #End Region

@@ -49,6 +49,12 @@ Partial Public Class frmStandardRate
     Private Sub frmStandardRate_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
         Try
+            GridLoad(grd)
+            GridLoad(grd1)
+            If rates IsNot Nothing Then
+                grd(iStartRow, ECOL.Rate).Text = rates.PurchaseRate.ToString("0.00")
+                grd1(iStartRow, ECOL.Rate).Text = rates.SellingRate.ToString("0.00")
+            End If
 
         Catch ex As Exception
             log.Error(ex)
@@ -116,8 +122,20 @@ Partial Public Class frmStandardRate
     ''' </summary>
     ''' <param name="GrdName"></param>
     ''' <remarks></remarks>
+    ''' <summary>One entry row (iStartRow, the rows above it hidden): the rate and its unit; grd the standard cost, grd1 the selling price.</summary>
     Private Sub GridLoad(ByVal GrdName As GridExtensions.DataEntryGrid)
         Try
+            GrdName.ColCount = ECOL.PerUnit
+            GrdName.RowCount = iStartRow
+            For iCol As Integer = 1 To ECOL.Applicable_From
+                GrdName.ColWidths(iCol) = 0
+            Next
+            For iRow As Integer = 1 To iStartRow - 1
+                GrdName.RowHeights(iRow) = 0
+            Next
+            GrdName(0, ECOL.Rate).Text = If(GrdName Is grd, "Standard Cost", "Selling Price")
+            GrdName(0, ECOL.PerUnit).Text = "Per"
+            GrdName(iStartRow, ECOL.PerUnit).ReadOnly = True
 
         Catch ex As Exception
             log.Error(ex)
@@ -256,8 +274,12 @@ Partial Public Class frmStandardRate
     ''' The IStockItem and IItemAttribute overloads of GetStdRates and FillStdRates must be kept in
     ''' step, since each form source uses one pair.
     ''' </summary>
+    ''' <summary>OK: the item's standard cost and selling price become the grids' rates (saved with the item).</summary>
     Public Sub GetStdRates(ByRef StockItem As IStockItem)
         Try
+            If DialogResult <> DialogResult.OK Then Exit Sub
+            rates.PurchaseRate = CDec(Val(grd(iStartRow, ECOL.Rate).Text))
+            rates.SellingRate = CDec(Val(grd1(iStartRow, ECOL.Rate).Text))
 
         Catch ex As Exception
             log.Error(ex)
@@ -270,8 +292,12 @@ Partial Public Class frmStandardRate
 #Region "Fill the Screen"
 
 
+    ''' <summary>The standard rates of the item the grids show.</summary>
+    Private rates As ItemStandardRate
+
     Public Sub FillStdRates(ByRef StockItem As IStockItem)
         Try
+            rates = CType(StockItem, StockItem).StandardRates.Rates()
 
         Catch ex As Exception
             log.Error(ex)

@@ -74,4 +74,30 @@ Partial Public Class StockItemDialogsTests
                         Assert.Equal(New String() {CStr(ledgers(0)("Name")), CStr(ledgers(1)("Name"))}, shown.ToArray())
                     End Sub)
     End Sub
+
+    <Fact>
+    Public Sub StandardRatesAreStoredAndShownAgain()
+        WithNewItem(Sub(item)
+                        CType(Field(item, "txtName"), Control).Text = "Zinc Bar"
+                        CType(Field(item, "chkSetStdRate"), CheckBox).Checked = True
+                        DialogsOpenedBy(item, "chkSetStdRate_Click", New Object() {Nothing, EventArgs.Empty}, Sub(d)
+                                                                                                                  CType(Field(d, "grd"), GridExtensions.DataEntryGrid)(3, 5).Text = "40"
+                                                                                                                  CType(Field(d, "grd1"), GridExtensions.DataEntryGrid)(3, 5).Text = "55.5"
+                                                                                                                  CType(Field(d, "ButtonOK"), Button).PerformClick()
+                                                                                                              End Sub)
+                        item.GetType().GetMethod("ProcessCmdKey", Flags).Invoke(item, New Object() {New Message, Keys.Control Or Keys.A})
+                        item.Close()
+                        Dim id As Integer = CInt(db.Query("HomeCo", "SELECT ID FROM tblStockItem WHERE Name = 'Zinc Bar'").Rows(0)(0))
+                        Dim stored As DataRow = db.Query("HomeCo", "SELECT PurchaseRate, SellingRate FROM belmeVelMst_Stock WHERE ItemCode = " & id).Rows(0)
+                        Assert.Equal(New Decimal() {40D, 55.5D}, stored.ItemArray.Select(Function(v) CDec(v)).ToArray())
+                        Call New BELMEVEL.Masters.MasterFactory().Show(BELMEVEL.WID.Masters.Inventory.StockItems, BELMEVEL.eSaveModeType.Alter, id)
+                        Dim again As Form = BELMEVEL.UI.MDIMain.DefInstance.MdiChildren.Single(Function(f) f.GetType().Name = "frmStkItem")
+                        Dim shown As New List(Of String)
+                        DialogsOpenedBy(again, "chkSetStdRate_Click", New Object() {Nothing, EventArgs.Empty}, Sub(d)
+                                                                                                                   shown.Add(CType(Field(d, "grd"), GridExtensions.DataEntryGrid)(3, 5).Text)
+                                                                                                                   shown.Add(CType(Field(d, "grd1"), GridExtensions.DataEntryGrid)(3, 5).Text)
+                                                                                                               End Sub)
+                        Assert.Equal(New String() {"40.00", "55.50"}, shown.ToArray())
+                    End Sub)
+    End Sub
 End Class
