@@ -1163,8 +1163,8 @@ Imports TPPIAPI
     ''' </summary>
     Public Overrides Sub Save()
         m_view.UpdateBaseView(Me)
-        ' The opening batches (and their serial numbers) and the default ledgers taken on the screen are written under the item.
-        For Each view As BaseView In New BaseView() {CType(mBatchAllocations, BaseView), CType(mDefaultLedgerList, BaseView), mStandardRates}
+        ' The opening batches (and their serial numbers), default ledgers, standard rates and components taken on the screen are written under the item.
+        For Each view As BaseView In New BaseView() {CType(mBatchAllocations, BaseView), CType(mDefaultLedgerList, BaseView), mStandardRates, CType(mComponentList, BaseView)}
             If view Is Nothing Then Continue For
             For Each row As DataRow In view.DataTable.Select("", "", DataViewRowState.CurrentRows Or DataViewRowState.Deleted)
                 CType(view.GetEntity(row), BaseChildEntity).Save(PrimaryKey)
@@ -1316,6 +1316,10 @@ Imports TPPIAPI
     ''' </summary>
     ''' <returns>IStockItemComponentList instance</returns>
     Public Function CreateComponentListRow() As IStockItemComponentList Implements IStockItem.CreateComponentListRow
+        Dim view As StockItemComponentListView = CType(ComponentList, StockItemComponentListView)
+        Dim row As New StockItemComponentList(view, view.CreateRow())
+        view.AddRow(row.Row)
+        Return row
     End Function
     Private mComponentList As IStockItemComponentListView
     '<CreateStockItemComponentView>
@@ -1324,6 +1328,8 @@ Imports TPPIAPI
     ''' </summary>
     <DescriptionAttribute("StockItemComponentList")> Public ReadOnly Property ComponentList() As IStockItemComponentListView Implements IStockItem.ComponentList
         Get
+            If mComponentList Is Nothing Then mComponentList = New StockItemComponentListView(Me)
+            Return mComponentList
         End Get
     End Property
 #End Region

@@ -114,7 +114,8 @@ Partial Friend Class frmBOM
     Private Sub frmBOM_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
     End Sub
 
-    Private Sub frmBOM_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmBOM_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GridLoad()
     End Sub
 #End Region
 
@@ -125,10 +126,29 @@ Partial Friend Class frmBOM
     ''' FillBoM and GetBoM each come in two overloads, one taking a stock item and one taking an
     ''' item attribute. The compiler picks the overload from the declared type of the argument.
     ''' </summary>
+    ''' <summary>The item whose components the grid shows.</summary>
+    Private stockItem As IStockItem
+
     Public Sub FillBoM(ByRef SI As IStockItem)
+        stockItem = SI
     End Sub
 
+    ''' <summary>OK: the item's components become the grid's rows that name a stock item (its godown by name, else the main location).</summary>
     Public Sub GetBoM(ByRef SI As IStockItem)
+        If DialogResult <> DialogResult.OK Then Return
+        For Each row As DataRow In CType(SI.ComponentList, BaseView).DataTable.Select()
+            row.Delete()
+        Next
+        Dim godowns As DataTable = TPPI.GetGodowns(New String() {"GodownId", "Name"}, True, False)
+        For iRow As Integer = iStartRow To grd.RowCount
+            Dim found As DataTable = New DBMisc().GetDataTableSQL("SELECT ID FROM tblStockItem WHERE Name = @p0", Trim(grd(iRow, ITEMECOL.ItemName).Text))
+            If found.Rows.Count = 0 Then Continue For
+            Dim component As IStockItemComponentList = SI.CreateComponentListRow()
+            component.Items = CType(New StockItemView().GetByPrimaryKey(CInt(found.Rows(0)(0))), IStockItem)
+            Dim godown() As DataRow = godowns.Select("Name = '" & grd(iRow, ITEMECOL.Godown).Text.Replace("'", "''") & "'")
+            CType(component, BaseEntity)("GodownID") = If(godown.Length = 0, 0, godown(0)("GodownId"))
+            component.ActualQty = Val(grd(iRow, ITEMECOL.Quantity).Text)
+        Next
     End Sub
 
     Public Sub FillBoM(ByRef SIA As IItemAttribute)
@@ -139,7 +159,31 @@ Partial Friend Class frmBOM
 #End Region
 
 #Region "GrdLoad"
+    ''' <summary>The component columns (item, godown, quantity), one row per component of the item and blank rows for more.</summary>
     Private Sub GridLoad()
+        grd.ColCount = ITEMECOL.Quantity
+        For iCol As Integer = 1 To ITEMECOL.ItemName - 1
+            grd.ColWidths(iCol) = 0
+        Next
+        grd(0, ITEMECOL.ItemName).Text = "Name of Item"
+        grd(0, ITEMECOL.Godown).Text = "Godown"
+        grd(0, ITEMECOL.Quantity).Text = "Quantity"
+        Dim components As New List(Of IStockItemComponentList)
+        If stockItem IsNot Nothing Then
+            Dim view As BaseView = CType(stockItem.ComponentList, BaseView)
+            components = view.DataTable.Select().Select(Function(r) CType(view.GetEntity(r), IStockItemComponentList)).ToList()
+        End If
+        grd.RowCount = iStartRow + components.Count + 2
+        For iRow As Integer = 1 To iStartRow - 1
+            grd.RowHeights(iRow) = 0
+        Next
+        Dim godowns As DataTable = TPPI.GetGodowns(New String() {"GodownId", "Name"}, True, False)
+        For i As Integer = 0 To components.Count - 1
+            grd(iStartRow + i, ITEMECOL.ItemName).Text = If(components(i).Items Is Nothing, "", components(i).Items.Name)
+            Dim godown() As DataRow = godowns.Select("GodownId = " & CInt(CType(components(i), BaseEntity)("GodownID")))
+            If godown.Length > 0 Then grd(iStartRow + i, ITEMECOL.Godown).Text = CStr(godown(0)("Name"))
+            grd(iStartRow + i, ITEMECOL.Quantity).Text = components(i).ActualQty.ToString("0.####")
+        Next
     End Sub
     Private Sub Style_AddNewRow(ByVal dRow As Integer)
     End Sub

@@ -68,8 +68,8 @@ Partial Public Class frmStkItem
             'Earlier it was from last company created /saved which wrong now
             SetBaseUnitsInConversionTextBoxNew()
 
-            ' The bill of materials option starts disabled on load.
-            chkBoM.Enabled = False
+            ' The bill of materials option is offered when the company allows component lists (bills of materials).
+            chkBoM.Enabled = BELMEVELInstance IsNot Nothing AndAlso BELMEVELInstance.Features IsNot Nothing AndAlso BELMEVELInstance.Features.AllowComponentListDetailsBillOfMaterials
             ' The third unit combo accepts at most 3 typed characters.
             cmbUnit3.MaxLength = 3
 

@@ -100,4 +100,39 @@ Partial Public Class StockItemDialogsTests
                         Assert.Equal(New String() {"40.00", "55.50"}, shown.ToArray())
                     End Sub)
     End Sub
+
+    <Fact>
+    Public Sub BillOfMaterialsIsOfferedByTheCompanyAndItsComponentsAreStoredAndShownAgain()
+        db.Execute("HomeCo", "INSERT INTO tblStockItem (Name) VALUES ('Axle Pin')", "INSERT INTO tblStockItem (Name) VALUES ('Axle Nut')", "UPDATE CompanyFeatures SET AllowComponentListDetailsBillOfMaterials = 1")
+        Try
+            WithCompany(Sub() WithNewItem(Sub(item)
+                                              Dim press = Sub(f As Form, k As Keys) f.GetType().GetMethod("ProcessCmdKey", Flags).Invoke(f, New Object() {New Message, k})
+                                              CType(Field(item, "txtName"), Control).Text = "Axle"
+                                              Dim tick As CheckBox = CType(Field(item, "chkBoM"), CheckBox)
+                                              Assert.True(tick.Enabled)
+                                              tick.Checked = True
+                                              DialogsOpenedBy(item, "chkBoM_Click", New Object() {Nothing, EventArgs.Empty}, Sub(d)
+                                                                                                                                 Dim g As GridExtensions.DataEntryGrid = CType(Field(d, "grd"), GridExtensions.DataEntryGrid)
+                                                                                                                                 g(3, 4).Text = "Axle Pin" : g(3, 6).Text = "2"
+                                                                                                                                 g(4, 4).Text = "Axle Nut" : g(4, 6).Text = "4"
+                                                                                                                                 CType(Field(d, "ButtonOK"), Button).PerformClick()
+                                                                                                                             End Sub)
+                                              press(item, Keys.Control Or Keys.A)
+                                              item.Close()
+                                              Dim id As Integer = CInt(db.Query("HomeCo", "SELECT ID FROM tblStockItem WHERE Name = 'Axle'").Rows(0)(0))
+                                              Dim stored = db.Query("HomeCo", "SELECT i.Name, c.GodownID, c.ActualQty FROM StockItemComponentList c JOIN tblStockItem i ON i.ID = c.ItemID WHERE c.StockItemID = " & id & " ORDER BY c.ActualQty").Rows.Cast(Of DataRow)().Select(Function(r) r(0) & "/" & CInt(r(1)) & "/" & CDec(r(2))).ToArray()
+                                              Assert.Equal(New String() {"Axle Pin/0/2", "Axle Nut/0/4"}, stored)
+                                              Call New BELMEVEL.Masters.MasterFactory().Show(BELMEVEL.WID.Masters.Inventory.StockItems, BELMEVEL.eSaveModeType.Alter, id)
+                                              Dim again As Form = BELMEVEL.UI.MDIMain.DefInstance.MdiChildren.Single(Function(f) f.GetType().Name = "frmStkItem")
+                                              Dim shown As New List(Of String)
+                                              DialogsOpenedBy(again, "chkBoM_Click", New Object() {Nothing, EventArgs.Empty}, Sub(d)
+                                                                                                                                  Dim g As GridExtensions.DataEntryGrid = CType(Field(d, "grd"), GridExtensions.DataEntryGrid)
+                                                                                                                                  For r As Integer = 3 To 4 : shown.Add(g(r, 4).Text & " " & g(r, 5).Text & " " & g(r, 6).Text) : Next
+                                                                                                                              End Sub)
+                                              Assert.Equal(New String() {"Axle Pin Main Location 2", "Axle Nut Main Location 4"}, shown.ToArray())
+                                          End Sub))
+        Finally
+            db.Execute("HomeCo", "UPDATE CompanyFeatures SET AllowComponentListDetailsBillOfMaterials = 0")
+        End Try
+    End Sub
 End Class

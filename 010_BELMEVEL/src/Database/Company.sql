@@ -1962,3 +1962,6 @@ GO
 -- 013 frmDefaultLedgers: a stock item's default ledger (StockItemDefaultLedgerList.Ledger) and its percentage.
 ALTER TABLE StockItemDefaultLedgerList ADD LedgerID int NULL, Percentage float NULL
 GO
+-- 013 frmBOM: a stock item's components (StockItem.ComponentList): the component item, its godown (0 the main location), quantity.
+CREATE TABLE StockItemComponentList (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, StockItemID int NULL, ItemID int NULL, GodownID int NULL, ActualQty float NULL)
+GO
