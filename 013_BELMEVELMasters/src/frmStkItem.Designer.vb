@@ -641,19 +641,21 @@ Partial Class frmStkItem
         '
         'pageGeneral: the item's fields on the left, tax and packaging on the right, the opening balance below
         '
-        Me.tblGeneralMain.ColumnCount = 4
+        Me.tblGeneralMain.ColumnCount = 1
+        Me.tblGeneralMain.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+        Me.tblGeneralMain.Dock = System.Windows.Forms.DockStyle.Top
         Me.tblGeneralMain.AutoSize = True
         Me.pageGeneral.Controls.Add(Me.tblGeneralMain)
         Me.Panel2.AutoSize = True
         Me.Panel2.Controls.Add(Me.tblGeneralLeft)
         Me.tblGeneralMain.Controls.Add(Me.Panel2, 0, 0)
-        Me.tblGeneralMain.Controls.Add(Me.tblGeneralRight, 0, 1)
+        Me.tblGeneralMain.Controls.Add(Me.tblGeneralRight, 0, 3)
         Me.tblGeneralMain.SetColumnSpan(Me.tblGeneralRight, 4)
-        Me.tblGeneralMain.Controls.Add(Me.splblOpeningBalance, 0, 2)
+        Me.tblGeneralMain.Controls.Add(Me.splblOpeningBalance, 0, 1)
         Me.tblGeneralMain.SetColumnSpan(Me.splblOpeningBalance, 4)
         Me.grpOpBalance.AutoSize = True
         Me.grpOpBalance.Controls.Add(Me.tblOpeningBalance)
-        Me.tblGeneralMain.Controls.Add(Me.grpOpBalance, 0, 3)
+        Me.tblGeneralMain.Controls.Add(Me.grpOpBalance, 0, 2)
         Me.tblGeneralMain.SetColumnSpan(Me.grpOpBalance, 4)
         Me.tblGeneralLeft.ColumnCount = 3
         Me.tblGeneralLeft.AutoSize = True

@@ -135,4 +135,19 @@ Partial Public Class StockItemDialogsTests
             db.Execute("HomeCo", "UPDATE CompanyFeatures SET AllowComponentListDetailsBillOfMaterials = 0")
         End Try
     End Sub
+
+    <Fact>
+    Public Sub OpeningBalanceFieldsAreInTheGeneralPagesVisibleArea()
+        WithNewItem(Sub(item)
+                        Application.DoEvents()
+                        Dim page As Control = CType(Field(item, "pageGeneral"), Control)
+                        For Each name As String In {"txtQuantity", "txtOpRate", "txtRateValue"}
+                            Dim box As Control = CType(Field(item, name), Control)
+                            Dim at As Drawing.Point = page.PointToClient(box.PointToScreen(Drawing.Point.Empty))
+                            Assert.InRange(at.Y + box.Height, 1, page.ClientSize.Height)
+                            Assert.InRange(at.X + box.Width, 1, page.ClientSize.Width)
+                            Assert.True(box.Parent.ClientRectangle.Contains(New Drawing.Rectangle(box.Location, box.Size)), name)
+                        Next
+                    End Sub)
+    End Sub
 End Class
