@@ -639,7 +639,7 @@ Partial Class frmStkItem
         Me.TabControl1.TabPages.Add(Me.pageReorderLevel)
         Me.TabControl1.Size = New System.Drawing.Size(940, 620)
         '
-        'pageGeneral: the item's fields on the left, tax and packaging on the right, the opening balance below
+        'pageGeneral: the item's fields, the opening balance under them, then tax and packaging
         '
         Me.tblGeneralMain.ColumnCount = 1
         Me.tblGeneralMain.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
