@@ -1163,6 +1163,13 @@ Imports TPPIAPI
     ''' </summary>
     Public Overrides Sub Save()
         m_view.UpdateBaseView(Me)
+        ' The opening batches (and their serial numbers), default ledgers, standard rates and components taken on the screen are written under the item.
+        For Each view As BaseView In New BaseView() {CType(mBatchAllocations, BaseView), CType(mDefaultLedgerList, BaseView), mStandardRates, CType(mComponentList, BaseView)}
+            If view Is Nothing Then Continue For
+            For Each row As DataRow In view.DataTable.Select("", "", DataViewRowState.CurrentRows Or DataViewRowState.Deleted)
+                CType(view.GetEntity(row), BaseChildEntity).Save(PrimaryKey)
+            Next
+        Next
     End Sub
 
 
@@ -1270,6 +1277,13 @@ Imports TPPIAPI
     ''' </summary>
     ''' <returns>IStockItemDefaultLedgerList instance</returns>
     Public Function CreateDefaultLedgerListRow() As IStockItemDefaultLedgerList Implements IStockItem.CreateDefaultLedgerListRow
+        Dim view As StockItemDefaultLedgerListView = CType(DefaultLedgerList, StockItemDefaultLedgerListView)
+        Dim row As New StockItemDefaultLedgerList(view, view.CreateRow())
+        ' A new row takes the table's defaults (its ledger not taken from the item, no tax classification).
+        row("LEDGER_FROM_ITEM") = False
+        row("TAX_CLASSIFICATION") = 0
+        view.AddRow(row.Row)
+        Return row
     End Function
     Private mDefaultLedgerList As IStockItemDefaultLedgerListView
     '<CreateStockItemDefaultLedgersView>
@@ -1279,6 +1293,19 @@ Imports TPPIAPI
     <DescriptionAttribute("StockItemDefaultLedgerList")> _
     Public ReadOnly Property DefaultLedgerList() As IStockItemDefaultLedgerListView Implements IStockItem.DefaultLedgerList
         Get
+            If mDefaultLedgerList Is Nothing Then mDefaultLedgerList = New StockItemDefaultLedgerListView(Me)
+            Return mDefaultLedgerList
+        End Get
+    End Property
+#End Region
+
+#Region "StandardRates"
+    <NonSerialized()> Private mStandardRates As ItemStandardRateView
+    ''' <summary>The item's standard cost and selling price (frmStandardRate), as the vouchers read them.</summary>
+    Public ReadOnly Property StandardRates() As ItemStandardRateView
+        Get
+            If mStandardRates Is Nothing Then mStandardRates = New ItemStandardRateView(Me)
+            Return mStandardRates
         End Get
     End Property
 #End Region
@@ -1289,6 +1316,10 @@ Imports TPPIAPI
     ''' </summary>
     ''' <returns>IStockItemComponentList instance</returns>
     Public Function CreateComponentListRow() As IStockItemComponentList Implements IStockItem.CreateComponentListRow
+        Dim view As StockItemComponentListView = CType(ComponentList, StockItemComponentListView)
+        Dim row As New StockItemComponentList(view, view.CreateRow())
+        view.AddRow(row.Row)
+        Return row
     End Function
     Private mComponentList As IStockItemComponentListView
     '<CreateStockItemComponentView>
@@ -1297,6 +1328,8 @@ Imports TPPIAPI
     ''' </summary>
     <DescriptionAttribute("StockItemComponentList")> Public ReadOnly Property ComponentList() As IStockItemComponentListView Implements IStockItem.ComponentList
         Get
+            If mComponentList Is Nothing Then mComponentList = New StockItemComponentListView(Me)
+            Return mComponentList
         End Get
     End Property
 #End Region
@@ -1307,6 +1340,10 @@ Imports TPPIAPI
     ''' </summary>
     ''' <returns>IStockItemBatchAllocation instance</returns>
     Public Function CreateBatchAllocationsRow() As IStockItemBatchAllocation Implements IStockItem.CreateBatchAllocationsRow
+        Dim view As StockItemBatchAllocationView = CType(BatchAllocations, StockItemBatchAllocationView)
+        Dim ba As New StockItemBatchAllocation(view, view.CreateRow())
+        view.AddRow(ba.Row)
+        Return ba
     End Function
     Private mBatchAllocations As IStockItemBatchAllocationView
     '<CreateStockItemBatchView>
@@ -1315,6 +1352,8 @@ Imports TPPIAPI
     ''' </summary>
     <DescriptionAttribute("StockItemBatchAllocation")> Public ReadOnly Property BatchAllocations() As IStockItemBatchAllocationView Implements IStockItem.BatchAllocations
         Get
+            If mBatchAllocations Is Nothing Then mBatchAllocations = New StockItemBatchAllocationView(Me)
+            Return mBatchAllocations
         End Get
     End Property
 #End Region

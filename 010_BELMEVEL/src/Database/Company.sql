@@ -1964,3 +1964,17 @@ GO
 -- frmCustomize (Tools > Bar Code Printing: the item grid's Part No and the labels, Smart_List_Barcode_GetItems).
 ALTER VIEW ITEM AS SELECT Partnumber AS Part_No, Name FROM tblStockItem
 GO
+-- i24b (013 frmStkItem: the opening quantity: frmItemAllocation writes a stock item's opening batches through
+-- StockItem.BatchAllocations (StockItemBatchAllocation rows, GodownID 0 the main location) and frmSerialNo
+-- their serial numbers through StockItemBatchAllocation.SerialNo (BatchSerialNumbers, as a voucher's are)).
+CREATE TABLE StockItemBatchAllocation (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, StockItemID int NULL, Batch nvarchar(255) NULL, GodownID int NULL, ExpiryDate datetime NULL, ManufacturingDate datetime NULL, ExpiryPeriod nvarchar(50) NULL,
+ OpeningBalance decimal(18,4) NULL, OpeningBalance_Unit2 decimal(18,4) NULL, OpeningBalance_Unit3 decimal(18,4) NULL, HAS_ADDITIONAL_UNIT bit NULL, OpeningRate decimal(18,4) NULL, OpeningValue decimal(18,4) NULL)
+GO
+ALTER TABLE BatchSerialNumbers ADD StockItemBatchAllocationID int NULL
+GO
+-- 013 frmDefaultLedgers: a stock item's default ledger (StockItemDefaultLedgerList.Ledger) and its percentage.
+ALTER TABLE StockItemDefaultLedgerList ADD LedgerID int NULL, Percentage float NULL
+GO
+-- 013 frmBOM: a stock item's components (StockItem.ComponentList): the component item, its godown (0 the main location), quantity.
+CREATE TABLE StockItemComponentList (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, StockItemID int NULL, ItemID int NULL, GodownID int NULL, ActualQty float NULL)
+GO
