@@ -7,19 +7,10 @@ Imports BELMEVEL.SmartList
 ''' </summary>
 <Collection("Database")>
 Public Class BarcodeLabelGridTests
-    Implements IDisposable
-
-    Private Const Company As String = "SLBarcodeGrid"
-    Private ReadOnly db As SqlServerFixture
+    Inherits OwnCompanyTests
 
     Public Sub New(ByVal db As SqlServerFixture)
-        Me.db = db
-        db.CreateCompanyDatabase(Company)
-        BELMEVEL.UtilityGlobals.gCompany.Database = Company
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        BELMEVEL.UtilityGlobals.gCompany.Database = SqlServerFixture.CompanyDatabase
+        MyBase.New(db, "SLBarcodeGrid")
     End Sub
 
     <Fact>

@@ -9,19 +9,10 @@ Imports BELMEVEL.SmartList
 ''' </summary>
 <Collection("Database")>
 Public Class PivotReportsTests
-    Implements IDisposable
-
-    Private Const Company As String = "SLPivots"
-    Private ReadOnly db As SqlServerFixture
+    Inherits OwnCompanyTests
 
     Public Sub New(ByVal db As SqlServerFixture)
-        Me.db = db
-        db.CreateCompanyDatabase(Company)
-        BELMEVEL.UtilityGlobals.gCompany.Database = Company
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        BELMEVEL.UtilityGlobals.gCompany.Database = SqlServerFixture.CompanyDatabase
+        MyBase.New(db, "SLPivots")
     End Sub
 
     <Fact>
