@@ -136,6 +136,8 @@ Public Class DlgCRSerialNumberDetails
             Exit Sub
         End If
 
+        Me.cboSerialNo.DataSource = Nothing
+        Me.cboSerialNo.DropDownItems.Clear()
         Me.cboSerialNo.Clear()
 
         '' Fill It
@@ -167,6 +169,7 @@ Public Class DlgCRSerialNumberDetails
             End With
 
         End If
+        Me.cboSerialNo.BindDataWithSelect(Me.cboSerialNo.DropDownItems.OfType(Of AutoCompleteComboItem)().ToList(), "Value", "Text", False)
         ' Every refill resets the selection to the "all" entry.
         Me.cboSerialNo.SelectedValue = Integer.MinValue
 

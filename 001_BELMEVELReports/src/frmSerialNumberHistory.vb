@@ -155,11 +155,19 @@ Public Class frmSerialNumberHistory
 
     Private Overloads Sub ShowCustomize(ByVal eTab As eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements ICustomizable.ShowCustomize
 
+        ' The dialog edits a ParamSerialNumberDetail: it gets the history's item and serial number, which take its choices back on OK.
+        Dim history As ParamSerialNumberHistory = CType(Me.Options, ParamSerialNumberHistory)
+        Dim detail As New ParamSerialNumberDetail With {.StockItemID = history.StockItemID, .SerialNumber = history.SerialNumber}
         Dim customDialog As DlgCRSerialNumberDetails
-        customDialog = New DlgCRSerialNumberDetails(CType(Me.Options, ParamSerialNumberDetail), Me.GetWindowID)
+        customDialog = New DlgCRSerialNumberDetails(detail, Me.GetWindowID)
 
         '' Show the Customize Dialog 
-        ShowCustomizeDialog(Me, customDialog)
+        If customDialog.ShowDialog(Me) = DialogResult.OK Then
+            customDialog.UpdateReportParameters()
+            history.StockItemID = detail.StockItemID
+            history.SerialNumber = detail.SerialNumber
+            Me.RefreshReport(Me)
+        End If
 
     End Sub
 

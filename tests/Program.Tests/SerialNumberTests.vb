@@ -123,6 +123,13 @@ Public Class SerialNumberTests
                                       Dim history As Form = ReportsR24Tests.Open("SerialNumberHistory")
                                       Dim serial As String = history.Text.Substring("Serial Number History: ".Length)
                                       Assert.Equal(CInt(db.Query("HomeCo", "SELECT COUNT(*) FROM BatchSerialNumbers WHERE Name = '" & serial & "'").Rows(0)(0)), ReportsR24Tests.Rows(CType(Field(history, "grd"), Syncfusion.Windows.Forms.Grid.GridControl), 1).Length)
+                                      ' F12 lists the item's serial numbers; the one picked is the history shown.
+                                      ReportsR24Tests.Customize(main, Sub(dlg)
+                                                                          CType(Field(dlg, "cboStockItem"), BELMEVEL.UI.Controls.AutoCompleteCombo).SelectedValue = ids("Tablet SN")
+                                                                          CType(Field(dlg, "cboSerialNo"), BELMEVEL.UI.Controls.AutoCompleteCombo).SelectedValue = "T-2"
+                                                                      End Sub)
+                                      Assert.Equal("Serial Number History: T-2", history.Text)
+                                      Assert.Equal({"12-Dec-2026 Report Buyer SN-R 300.00"}, ReportsR24Tests.Rows(CType(Field(history, "grd"), Syncfusion.Windows.Forms.Grid.GridControl), 1, 2, 5, 11))
                                       history.Close()
                                   End Sub)
     End Sub
