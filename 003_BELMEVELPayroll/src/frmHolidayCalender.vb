@@ -277,6 +277,8 @@ Public Class frmHolidayCalender
     ''' saved.
     ''' </summary>
     Private Sub CreateMode()
+        ' A new holiday: the ID of the one shown or saved before does not stay in v.
+        v.ID = Nothing
         ' The number of days (read-only) is that of the one date selected.
         txtNoOfDays.Text = "1"
         chkPaidHoliday.Enabled = True

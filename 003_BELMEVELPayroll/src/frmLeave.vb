@@ -31,7 +31,8 @@ Friend Class frmLeave : Inherits MasterBaseNew : Implements IDataEntry, IWindowI
         Dim i As ILeave = TCModel.CreateClass(GetType(ILeave))
         i.ID = 0
         MyBase.CreateNew()
-        cmbUnderView.SelectedIndex = -1
+        ' Listed again, so none is chosen: on the list as it was, -1 falls back to its first record under Mono and the save would rename it.
+        FillList(Nothing)
     End Sub
 
     Public Sub DeleteEntry() Implements BELMEVEL.IDataEntry.DeleteEntry
