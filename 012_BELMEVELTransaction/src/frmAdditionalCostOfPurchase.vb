@@ -531,6 +531,9 @@ Public Class frmAdditionalCostOfPurchase
             ShowErrorMsgBox(ex.Message)
             Return False
         End Try
+        Using numbering As New Global.BELMEVEL.NumberingVoucher()
+            numbering.ReNumberVoucherWhenVoucherInsert(voucher.ID)
+        End Using
         OnMasterSave(New MasterSaveEventArgs With {.VouchersID = voucher.ID, .Success = True})
         Return True
     End Function

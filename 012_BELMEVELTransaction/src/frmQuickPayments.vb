@@ -315,6 +315,9 @@ Imports DRADEREL
             ShowErrorMsgBox(ex.Message)
             Exit Sub
         End Try
+        Using numbering As New Global.BELMEVEL.NumberingVoucher()
+            numbering.ReNumberVoucherWhenVoucherInsert(voucher.ID)
+        End Using
         OnMasterSave(New MasterSaveEventArgs With {.VouchersID = voucher.ID, .Success = True})
         LoadVoucher(0)
     End Sub

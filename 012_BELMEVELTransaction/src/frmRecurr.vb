@@ -113,6 +113,9 @@ Public Class frmRecurr
             p.LIST_ACCOUNTINGALLOCATIONS.Add(New DRADEREL.AccountingAllocation With {.LedgerID = CInt(cmbExpense.EditValue), .LedgerName = cmbExpense.Text, .Amount = row.Amount, .IsDeemedPositive = True})
             p.LIST_ACCOUNTINGALLOCATIONS.Add(New DRADEREL.AccountingAllocation With {.LedgerID = CInt(cmbLedger.EditValue), .LedgerName = cmbLedger.Text, .Amount = row.Amount, .IsDeemedPositive = False})
             p.Save()
+            Using numbering As New Global.BELMEVEL.NumberingVoucher()
+                numbering.ReNumberVoucherWhenVoucherInsert(p.ID)
+            End Using
             progressBar.PerformStep()
         Next
     End Sub
