@@ -112,12 +112,13 @@ Partial Friend Class frmDefaultLedgers
         Next
     End Sub
 
-    ''' <summary>One row per default ledger of the item in its grid, and blank rows for more.</summary>
+    ''' <summary>One row per default ledger of the item in its grid, and blank rows for more; every ledger cell drops down the names of Style_AddNewRow's list.</summary>
     Private Sub FillDefaultLedgerRows()
         Dim view As BaseView = CType(stockItem.DefaultLedgerList, BaseView)
         For Each g As GridExtensions.DataEntryGrid In New GridExtensions.DataEntryGrid() {grd, grd1}
             Dim entries = view.DataTable.Select().Select(Function(r) CType(view.GetEntity(r), IStockItemDefaultLedgerList)).Where(Function(e) e.Sales = (g Is grd)).ToList()
             g.RowCount = iStartRow + entries.Count + 2
+            g.FillColumnListFromDataTable(ECOL.LedgerName, New DBMisc().GetDataTableSQL("SELECT DISTINCT NAME FROM AcHead ORDER BY NAME"), "NAME", "NAME")
             For iRow As Integer = 1 To iStartRow - 1
                 g.RowHeights(iRow) = 0
             Next

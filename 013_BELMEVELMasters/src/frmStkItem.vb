@@ -590,6 +590,7 @@ Partial Public Class frmStkItem
 
 #Region "txtOpRate_Validating "
     Private Sub txtOpRate_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtOpRate.Validating
+        txtRateValue.Text = CStr(CDec(Val(txtQuantity.Text)) * CDec(Val(txtOpRate.Text)))
 	End Sub
 #End Region
 

@@ -511,11 +511,8 @@ CREATE TABLE AliasLedger (
 )
 GO
 
--- Account heads offered as default ledgers (013 frmDefaultLedgers).
-CREATE TABLE AcHead (
-    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    NAME nvarchar(255) NULL
-)
+-- Account heads offered as default ledgers (013 frmDefaultLedgers): the company's ledgers.
+CREATE VIEW AcHead AS SELECT ID, Name AS NAME FROM LEDGER
 GO
 
 -- User-defined fields of the masters (013 Master / UDF).

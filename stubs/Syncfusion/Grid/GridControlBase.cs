@@ -385,7 +385,42 @@ namespace Syncfusion.Windows.Forms.Grid
             editBox.Focus();
             editBox.SelectionStart = editBox.Text.Length;
             if (typed == null) editBox.SelectAll();
+            ShowChoices(s);
             Invalidate();
+        }
+
+        /// <summary>A combo box cell with a ChoiceList drops it down under its editor (the ComboBox
+        /// renderer's list): the item the typed text starts with is selected, Up/Down move the
+        /// selection, Enter/Tab or a click take the selected item into the cell.</summary>
+        private void ShowChoices(GridStyleInfo s)
+        {
+            ListBox list = Choices;
+            if (!string.Equals(s.CellType, "ComboBox", StringComparison.OrdinalIgnoreCase) || s.ChoiceList == null || s.ChoiceList.Count == 0) return;
+            if (list.Parent != this)
+            {
+                list.IntegralHeight = false;
+                list.MouseClick += delegate { if (list.SelectedIndex < 0) return; editBox.Text = (string)list.Items[list.SelectedIndex]; if (EndEdit(true)) Focus(); };
+                Controls.Add(list);
+            }
+            list.Items.Clear();
+            foreach (string item in s.ChoiceList) list.Items.Add(item);
+            Rectangle eb = editBox.Bounds;
+            int h = Math.Min(list.Items.Count, 8) * list.ItemHeight + 4;
+            h = Math.Min(h, Math.Max(ClientSize.Height - eb.Bottom, 3 * list.ItemHeight + 4));
+            list.Bounds = new Rectangle(eb.X, eb.Bottom, Math.Max(eb.Width, 150), h);
+            SelectChoice();
+            list.Visible = true;
+            list.BringToFront();
+        }
+
+        private ListBox Choices { get { return ((GridCellComboBoxCellRenderer)CellRenderers["ComboBox"]).ComboBoxControl; } }
+        private bool ChoicesShown { get { return Choices.Parent == this && Choices.Visible; } }
+
+        private void SelectChoice()
+        {
+            ListBox list = Choices;
+            int exact = list.FindStringExact(editBox.Text);
+            list.SelectedIndex = editBox.Text.Length == 0 ? -1 : exact >= 0 ? exact : list.FindString(editBox.Text);
         }
 
         /// <summary>Ends editing; with save, the text goes through OnValidate and SaveCellInfo into
@@ -411,6 +446,7 @@ namespace Syncfusion.Windows.Forms.Grid
             }
             editing = false;
             bool hadFocus = editBox.Focused;
+            Choices.Visible = false;
             editBox.Visible = false;
             if (hadFocus) Focus();
             Invalidate();
@@ -431,10 +467,18 @@ namespace Syncfusion.Windows.Forms.Grid
             try { return Convert.ChangeType(text, type); } catch { return text; }
         }
 
-        private void EditBoxTextChanged() { if (editing) OnCurrentCellChanged(EventArgs.Empty); }
+        private void EditBoxTextChanged() { if (editing) { if (ChoicesShown) SelectChoice(); OnCurrentCellChanged(EventArgs.Empty); } }
 
         private bool EditBoxKeyDown(KeyEventArgs e)
         {
+            ListBox list = Choices;
+            if (ChoicesShown && (e.KeyCode == Keys.Down || e.KeyCode == Keys.Up))
+            {
+                int i = list.SelectedIndex + (e.KeyCode == Keys.Down ? 1 : -1);
+                if (i >= 0 && i < list.Items.Count) list.SelectedIndex = i;
+                return true;
+            }
+            if (ChoicesShown && (e.KeyCode == Keys.Enter || e.KeyCode == Keys.Tab) && list.SelectedIndex >= 0) editBox.Text = (string)list.Items[list.SelectedIndex];
             OnCurrentCellKeyDown(e);
             if (e.Handled) return true;
             switch (e.KeyCode)

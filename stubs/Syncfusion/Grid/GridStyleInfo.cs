@@ -70,6 +70,8 @@ namespace Syncfusion.Windows.Forms.Grid
         private GridCellModelBase cellModel;
         public string Format { get; set; }
         public object Tag { get; set; }
+        /// <summary>The items a combo box cell drops down while it is edited.</summary>
+        public System.Collections.Specialized.StringCollection ChoiceList { get; set; }
         /// <summary>A second tag kept with the cell (stored).</summary>
         public object TextTag { get; set; }
         public string Description { get; set; }
@@ -132,7 +134,7 @@ namespace Syncfusion.Windows.Forms.Grid
             cellValue = other.cellValue; formattedText = other.formattedText;
             backColor = other.backColor; textColor = other.textColor;
             horizontalAlignment = other.horizontalAlignment; verticalAlignment = other.verticalAlignment;
-            CellValueType = other.CellValueType; CellType = other.CellType; Format = other.Format; Tag = other.Tag;
+            CellValueType = other.CellValueType; CellType = other.CellType; Format = other.Format; Tag = other.Tag; ChoiceList = other.ChoiceList;
             Enabled = other.Enabled; ReadOnly = other.ReadOnly; IsEmpty = other.IsEmpty; TextType = other.TextType; Border = other.Border;
             if (other.font != null) Font.CopyFrom(other.font);
             if (other.borders != null) { Borders.Left = other.borders.Left; Borders.Top = other.borders.Top; Borders.Right = other.borders.Right; Borders.Bottom = other.borders.Bottom; }
