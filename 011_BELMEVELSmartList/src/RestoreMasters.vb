@@ -34,6 +34,7 @@ Public Class RestoreMasters
               "FROM TRestoreMaster " & _
               "ORDER BY Description"
         ds = UT.GetDataSetOneConnection(sql)
+        Common.KeptRows(ds.Tables(0))
 
 
         dt.Columns.Add("Description", GetType(System.String))

@@ -22,7 +22,7 @@ Public Class RestoreVouchers
         sql = "SELECT *, CAST(0 AS BIT) AS Export " & vbNewLine & _
               "FROM TCHBU " & vbNewLine & _
               "ORDER BY DepositDate"
-        dt = UT.GetDataTableOneConnection(sql)
+        dt = Common.KeptRows(UT.GetDataTableOneConnection(sql))
 
         ' The renamed column must match the name GetGroupedColumns returns, or grouping and
         ' summaries find no column.

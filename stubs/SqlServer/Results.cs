@@ -20,6 +20,9 @@ namespace SqlServer
             var baseTable = new string[n]; var baseColumn = new string[n]; var key = new bool[n];
             System.Data.DataTable schema = null;
             try { schema = r.GetSchemaTable(); } catch (Exception) { }
+            // One * among the select list's items: the items after it are the last columns.
+            int star = hints == null || hints.Count(h => h == "*") != 1 ? -1 : Array.IndexOf(hints, "*");
+            if (star >= 0 && hints.Length - 1 <= n) hints = Enumerable.Range(0, n).Select(i => i < star ? hints[i] : i >= n - (hints.Length - 1 - star) ? hints[i - n + hints.Length] : null).ToArray();
             for (int i = 0; i < n; i++)
             {
                 string name = r.GetName(i);
@@ -29,7 +32,7 @@ namespace SqlServer
                 try { decl[i] = r.GetDataTypeName(i).Trim(); } catch (Exception) { decl[i] = ""; }
                 decl[i] = decl[i] == "INTEGER" || decl[i] == "REAL" || decl[i] == "TEXT" || decl[i] == "BLOB" ? "" : decl[i].ToLowerInvariant();
                 // SUM/MIN/MAX of a money or decimal column keeps the column's type, as in SQL Server.
-                if (decl[i] == "" && hints != null && hints.Length == n && hints[i] != null)
+                if (decl[i] == "" && hints != null && hints.Length == n && hints[i] != null && hints[i] != "*")
                 {
                     full[i] = hints[i]; decl[i] = hints[i].Split('(')[0];
                 }

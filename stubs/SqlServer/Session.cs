@@ -882,7 +882,7 @@ namespace SqlServer
         static readonly HashSet<string> Aggregates = new HashSet<string>(StringComparer.OrdinalIgnoreCase) { "SUM", "MIN", "MAX" };
 
         // For each select-list item of the form [ISNULL(]SUM|MIN|MAX([alias.]column)[, x)], the column's
-        // declared type when it is money, decimal or float; "bit" for CAST(x AS BIT) [alias]; the rest null.
+        // declared type when it is money, decimal or float; "bit" for CAST(x AS BIT) [alias]; "*" for * or t.*; the rest null.
         string[] AggregateHints(List<Tok> t)
         {
             if (t.Count < 2 || !t[0].Is("SELECT")) return null;
@@ -894,6 +894,8 @@ namespace SqlServer
             for (int k = 0; k < items.Count; k++)
             {
                 var it = items[k]; int p = 0;
+                // * or t.*: the columns it stands for are counted when the result is written (Results.Write).
+                if (it[it.Count - 1].IsOp("*") && (it.Count == 1 || (it.Count == 3 && it[1].IsOp(".")))) { hints[k] = "*"; continue; }
                 // CAST(x AS BIT) is a bit, as in SQL Server (SQLite reports no type for it).
                 if (it.Count > 5 && it[0].Is("CAST") && it[1].IsOp("(") && Enumerable.Range(2, it.Count - 4).Any(j => it[j].Is("AS") && it[j + 1].Is("BIT") && it[j + 2].IsOp(")") && (j + 3 == it.Count || it[j + 3].IsName || it[j + 3].Is("AS"))))
                 { hints[k] = "bit"; any = true; continue; }

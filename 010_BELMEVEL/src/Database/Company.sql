@@ -1627,9 +1627,9 @@ GO
 CREATE TABLE TRestoreMasterData (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, WindowID nvarchar(50) NOT NULL, TableName nvarchar(128) NOT NULL, Description nvarchar(255) NULL, RowData nvarchar(max) NULL, Export bit NOT NULL DEFAULT 1)
 GO
 -- The sales pivots (011 Sales by Category, Sales by Customer, ...): the item lines of the
--- vouchers (InventoryAllocation) with their item, party, date and voucher type (VoucherTypes as
--- the bridge writes them, else the company's VoucherType list).
-CREATE VIEW vw_BELMEVEL_SalesReportDatewise AS SELECT si.Name AS Stock_Item_Name, CAST(NULL AS nvarchar(255)) AS Stock_Group_Name, v.VoucherDate AS [Date], i.Quantity AS Quantity_Billed, i.Amount, i.Rate, MONTH(v.VoucherDate) AS [Month], YEAR(v.VoucherDate) AS [Year], l.Name AS Ledger_Name, v.VoucherNumber AS Voucher_No, COALESCE(t.Name, vt.Name) AS Voucher_Type_Name FROM InventoryAllocation i JOIN Vouchers v ON v.VouchersID = i.VouchersID LEFT JOIN VoucherTypes t ON t.VoucherTypesID = v.VoucherTypesID LEFT JOIN VoucherType vt ON vt.VoucherType_Id = v.VoucherTypesID LEFT JOIN tblStockItem si ON si.ID = i.StockItemsID LEFT JOIN LEDGER l ON l.ID = v.PartyLedgerID
+-- vouchers (InventoryAllocation) with their item and its stock group (Primary when none), party,
+-- date and voucher type (VoucherTypes as the bridge writes them, else the company's VoucherType list).
+CREATE VIEW vw_BELMEVEL_SalesReportDatewise AS SELECT si.Name AS Stock_Item_Name, sg.Name AS Stock_Group_Name, v.VoucherDate AS [Date], i.Quantity AS Quantity_Billed, i.Amount, i.Rate, MONTH(v.VoucherDate) AS [Month], YEAR(v.VoucherDate) AS [Year], l.Name AS Ledger_Name, v.VoucherNumber AS Voucher_No, COALESCE(t.Name, vt.Name) AS Voucher_Type_Name FROM InventoryAllocation i JOIN Vouchers v ON v.VouchersID = i.VouchersID LEFT JOIN VoucherTypes t ON t.VoucherTypesID = v.VoucherTypesID LEFT JOIN VoucherType vt ON vt.VoucherType_Id = v.VoucherTypesID LEFT JOIN tblStockItem si ON si.ID = i.StockItemsID LEFT JOIN StockGroup sg ON sg.StockGroupID = COALESCE(NULLIF(si.Parentgroupid, 0), 1) LEFT JOIN LEDGER l ON l.ID = v.PartyLedgerID
 GO
 -- Contacts and customers (011 frmContacts, frmCustomersList) read [Address]: the addresses the ledger's
 -- address dialog keeps (013 frmAddress, LedgerAddressDetail: the fields as 013 LedgerAddressDetail names

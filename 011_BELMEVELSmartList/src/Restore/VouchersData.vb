@@ -6,13 +6,14 @@ Public NotInheritable Class VouchersData
     End Sub
 
     ''' <summary>
-    ''' Puts back the vouchers chosen in the table (Export ticked) with their lines, each marked
-    ''' restored in the same transaction; the number put back.
+    ''' Puts back the vouchers of the table (the rows ticked, or all for Restore All; a row
+    ''' ticked and unticked again stays) with their lines, each marked restored in the same
+    ''' transaction; the number put back.
     ''' </summary>
     Public Shared Function InsertVouchers(ByVal dtUpdate As DataTable) As Integer
         Dim count As Integer = 0
         For Each dr As DataRow In dtUpdate.Rows
-            If dr.RowState = DataRowState.Deleted OrElse IsDBNull(dr("Export")) OrElse Not CBool(dr("Export")) OrElse IsDBNull(dr("RowData")) Then Continue For
+            If dr.RowState = DataRowState.Deleted OrElse (dr.RowState = DataRowState.Modified AndAlso Not CBool(dr("Export"))) OrElse IsDBNull(dr("RowData")) Then Continue For
             Dim commands = frmSmartList.InsertCommands(CStr(dr("RowData")))
             Dim restored As New BELMEVEL.General.Command("UPDATE TCHBU SET Export = 0 WHERE ID = @ID")
             restored.Parameters.Add("@ID", dr("ID"))
