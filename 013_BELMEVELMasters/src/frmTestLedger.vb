@@ -850,8 +850,8 @@ Partial Public Class frmTestLedger
             End If
         End If
         ledger.Name = txtName.Text
-        ' The group is the one whose name the Under box shows (typed, or picked after typing).
-        If cmbGroups.Text <> "" Then cmbGroups.SelectedIndex = cmbGroups.FindStringExact(cmbGroups.Text)
+        ' The group is the one whose name the Under box shows (typed, or picked after typing), or the first one a typed name begins.
+        If cmbGroups.Text <> "" Then cmbGroups.SelectedIndex = If(cmbGroups.FindStringExact(cmbGroups.Text) >= 0, cmbGroups.FindStringExact(cmbGroups.Text), cmbGroups.FindString(cmbGroups.Text))
         If cmbGroups.SelectedValue IsNot Nothing Then ledger.ParentID = CInt(cmbGroups.SelectedValue)
         ledger.OpBalance = CDec(Val(txtOpBal.Text))
         ledger.Credit = cmbDrCr.Text = "Cr"

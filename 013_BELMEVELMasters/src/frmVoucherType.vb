@@ -391,7 +391,7 @@ Public Class frmVoucherType
         txtName.Text = ""
     End Sub
 
-    ''' <summary>Deletes the voucher type on screen with its prefixes, suffixes and restart numbering.</summary>
+    ''' <summary>Deletes the voucher type on screen with its prefixes, suffixes and restart numbering, and its VoucherTypes row (same ID, written by clsMasters.SaveVoucherType).</summary>
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
         If ID Is Nothing OrElse Val(ID) <= 0 Then Return
         Dim db As New DBMisc
@@ -399,6 +399,7 @@ Public Class frmVoucherType
             db.ExecSQLQuery("DELETE FROM " & table & " WHERE VTypeID = @p0", CInt(ID))
         Next
         db.ExecSQLQuery("DELETE FROM VoucherType WHERE VoucherType_Id = @p0", CInt(ID))
+        db.ExecSQLQuery("DELETE FROM VoucherTypes WHERE VoucherTypesID = @p0", CInt(ID))
     End Sub
 
     Private Sub PrintDirect() Implements IDataEntry.PrintDirect

@@ -37,6 +37,35 @@ namespace DevExpress.XtraEditors
         /// <summary>Enter moves the focus to the next control.</summary>
         public bool EnterMoveNextControl { get; set; }
 
+        private string typedText = "";
+        private bool typing;
+
+        /// <summary>
+        /// A name typed picks the first row whose text begins with the letters typed so far (the
+        /// editor's incremental search); Backspace takes the last letter back. Another choice, or
+        /// leaving the box, starts a new search; a letter no name goes on with starts one.
+        /// </summary>
+        protected override void OnKeyPress(KeyPressEventArgs e)
+        {
+            if (DropDownStyle != ComboBoxStyle.DropDownList || (char.IsControl(e.KeyChar) && e.KeyChar != '\b')) { base.OnKeyPress(e); return; }
+            e.Handled = true;
+            if (e.KeyChar == '\b') typedText = typedText.Length == 0 ? "" : typedText.Remove(typedText.Length - 1);
+            else if (FindString(typedText + e.KeyChar) >= 0) typedText += e.KeyChar;
+            else if (FindString(e.KeyChar.ToString()) >= 0) typedText = e.KeyChar.ToString();
+            int i = typedText.Length == 0 ? -1 : FindString(typedText);
+            if (i >= 0 && i != SelectedIndex)
+            {
+                typing = true;
+                try { SelectedIndex = i; } finally { typing = false; }
+            }
+        }
+
+        protected override void OnLeave(EventArgs e)
+        {
+            typedText = "";
+            base.OnLeave(e);
+        }
+
         protected override void OnKeyDown(KeyEventArgs e)
         {
             base.OnKeyDown(e);
@@ -96,6 +125,7 @@ namespace DevExpress.XtraEditors
 
         protected override void OnSelectedIndexChanged(EventArgs e)
         {
+            if (!typing) typedText = "";
             base.OnSelectedIndexChanged(e);
             EditValueChanged?.Invoke(this, EventArgs.Empty);
         }

@@ -42,7 +42,7 @@ Public Class AutoCompleteCombo
     Protected Overrides Sub OnValidating(ByVal e As System.ComponentModel.CancelEventArgs)
         MyBase.OnValidating(e)
         If Me.Text = "" Then Exit Sub
-        If DoAutoComplete() = False Then
+        If DoAutoComplete(True) = False Then
             RaiseEvent ItemNotFound(Me, Nothing)
         End If
         IsDropDown = False
@@ -68,9 +68,13 @@ Public Class AutoCompleteCombo
     
     End Sub
 
-    ''' <summary>Selects the entry whose text is the text typed; False when there is none.</summary>
-    Private Function DoAutoComplete() As Boolean
+    ''' <summary>
+    ''' Selects the entry whose text is the text typed; False when there is none. With begins (the box
+    ''' left, or Enter), a box suggesting its list's entries takes the first entry the text begins.
+    ''' </summary>
+    Private Function DoAutoComplete(Optional ByVal begins As Boolean = False) As Boolean
         Dim i As Integer = FindStringExact(Me.Text)
+        If i < 0 AndAlso begins AndAlso AutoCompleteSource = AutoCompleteSource.ListItems Then i = FindString(Me.Text)
         If i < 0 Then Return False
         If SelectedIndex <> i Then SelectedIndex = i
         Return True
@@ -363,6 +367,7 @@ Public Class AutoCompleteCombo
     Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
         MyBase.OnKeyDown(e)
         If e.KeyCode = Keys.F5 Then RaiseEvent RequestRefresh(Me, EventArgs.Empty)
+        If e.KeyCode = Keys.Enter AndAlso Me.Text <> "" Then DoAutoComplete(True)
     End Sub
 #End Region
 
