@@ -19,7 +19,7 @@ Public Class TypedNamePickTests
                 Dim under As ComboBox = CType(Field(f, "cmbGroups"), ComboBox)
                 ' Typed keys reach the box's own text box (Mono's ComboBox edit part); then Enter.
                 CType(GetType(ComboBox).GetField("textbox_ctrl", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(under), TextBox).Text = "sundry cr"
-                GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(under, New Object() {New KeyEventArgs(Keys.Enter)})
+                GetType(Control).GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(under, New Object() {New Message, Keys.Enter})
                 Assert.Equal("Sundry Creditors", under.Text)
                 Press(f, Keys.Control Or Keys.A)
             End Sub)

@@ -367,8 +367,13 @@ Public Class AutoCompleteCombo
     Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
         MyBase.OnKeyDown(e)
         If e.KeyCode = Keys.F5 Then RaiseEvent RequestRefresh(Me, EventArgs.Empty)
-        If e.KeyCode = Keys.Enter AndAlso Me.Text <> "" Then DoAutoComplete(True)
     End Sub
+
+    ''' <summary>Enter takes the entry the typed text names or begins (also while the suggestion list is open).</summary>
+    Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
+        If keyData = Keys.Enter AndAlso Me.Text <> "" Then DoAutoComplete(True)
+        Return MyBase.ProcessCmdKey(msg, keyData)
+    End Function
 #End Region
 
 End Class
