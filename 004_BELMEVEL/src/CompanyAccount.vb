@@ -651,7 +651,8 @@ InvalidActiveCompanyKey:
     Public ReadOnly Property Company() As ICompanyAccount Implements ICompanyAccountView.Company
         <System.Diagnostics.DebuggerHidden()> _
         Get
-            ' With no matching active key, the Dictionary indexer throws KeyNotFoundException.
+            ' With no company open (the last one shut down) there is no active company: Nothing.
+            If Not Me.ContainsKey(Me.ActiveCompany) Then Return Nothing
             Return Me.ItemByKey(Me.ActiveCompany)
 
         End Get

@@ -561,10 +561,14 @@ Partial Public Class MDIMain
 
     Private Sub HandleEmails(ByVal sender As BELMEVEL.Task)
     End Sub
-    ''' <summary>A reminder's time has come (raised on the task thread): it is shown over the main window.</summary>
+    ''' <summary>A reminder's time has come (raised on the task thread): it is shown over the main window,
+    ''' which takes the keyboard back when it is closed (Mono hands it to no window, and the hot keys went nowhere).</summary>
     Private Sub HandleReminder(ByVal sender As BELMEVEL.Task, ByVal Trigger As BELMEVEL.DSTasks.TriggersRow)
         Dim text As String = sender.Row.TaskName & If(sender.Row.IsCommentNull, "", vbCrLf & sender.Row.Comment)
-        BeginInvoke(New MethodInvoker(Sub() MessageBox.Show(Me, text, "Reminder", MessageBoxButtons.OK, MessageBoxIcon.Information)))
+        BeginInvoke(New MethodInvoker(Sub()
+                                          MessageBox.Show(Me, text, "Reminder", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                                          Focus()
+                                      End Sub))
     End Sub
 
     Private Sub HandleNotify(ByVal sender As BELMEVEL.Task, ByVal Trigger As BELMEVEL.DSTasks.TriggersRow)
