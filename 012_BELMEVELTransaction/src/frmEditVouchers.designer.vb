@@ -346,6 +346,7 @@ Partial Class frmEditVouchers
         '
         'BarButtonRefresh
         '
+        Me.BarButtonRefresh.Caption = "&Refresh"
         Me.BarButtonRefresh.Id = 13
         Me.BarButtonRefresh.Name = "BarButtonRefresh"
         '

@@ -112,7 +112,7 @@ Public Class frmEditVouchers
     End Function
     ''' <summary>The company's vouchers, as the list shows them, each with its voucher type's name.</summary>
     Private Function GetDataTable() As DataTable
-        Return New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT COALESCE(t.Name, v.EntityType) AS VoucherType, v.* FROM Vouchers v LEFT JOIN VoucherType t ON t.VoucherType_Id = v.VoucherTypesID")
+        Return New Global.BELMEVEL.DBMisc().GetDataTableSQL("SELECT COALESCE(t.Name, vt.Name, v.EntityType) AS VoucherType, v.* FROM Vouchers v LEFT JOIN VoucherType t ON t.VoucherType_Id = v.VoucherTypesID LEFT JOIN VoucherTypes vt ON vt.VoucherTypesID = v.VoucherTypesID")
     End Function
 
     ''' <summary>
@@ -155,8 +155,10 @@ Public Class frmEditVouchers
 
     End Function
 
-    'Refresh Grid
+    'Refresh Grid: the vouchers are read again (an altered one shows its new values, a deleted one goes)
     Private Sub RefreshGridData()
+        dt.Clear()
+        dt.Merge(GetDataTable())
         OneFunctionToBindAllControls.RefreshGridData(Me.grd)
     End Sub
 

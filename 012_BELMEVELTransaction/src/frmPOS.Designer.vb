@@ -442,21 +442,21 @@ Partial Class frmPOS
         'TableLayoutPanel3
         '
         Me.TableLayoutPanel3.BackColor = System.Drawing.Color.Transparent
-        Me.TableLayoutPanel3.ColumnCount = 2
+        Me.TableLayoutPanel3.ColumnCount = 3
         Me.TableLayoutPanel3.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 180.0!))
         Me.TableLayoutPanel3.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 90.0!))
         Me.TableLayoutPanel3.Controls.Add(Me.Label5, 1, 2)
-        Me.TableLayoutPanel3.Controls.Add(Me.lblSubTotal, 1, 2)
-        Me.TableLayoutPanel3.Controls.Add(Me.lblBalance, 1, 7)
-        Me.TableLayoutPanel3.Controls.Add(Me.lblTotal, 1, 6)
+        Me.TableLayoutPanel3.Controls.Add(Me.lblSubTotal, 2, 2)
+        Me.TableLayoutPanel3.Controls.Add(Me.lblBalance, 2, 7)
+        Me.TableLayoutPanel3.Controls.Add(Me.lblTotal, 2, 4)
         Me.TableLayoutPanel3.Controls.Add(Me.Label7, 1, 3)
-        Me.TableLayoutPanel3.Controls.Add(Me.lblTax, 1, 3)
+        Me.TableLayoutPanel3.Controls.Add(Me.lblTax, 2, 3)
         Me.TableLayoutPanel3.Controls.Add(Me.Label6, 1, 7)
-        Me.TableLayoutPanel3.Controls.Add(Me.Label8, 1, 6)
+        Me.TableLayoutPanel3.Controls.Add(Me.Label8, 1, 4)
         Me.TableLayoutPanel3.Controls.Add(Me.Label9, 1, 5)
-        Me.TableLayoutPanel3.Controls.Add(Me.lblTendered, 1, 5)
+        Me.TableLayoutPanel3.Controls.Add(Me.lblTendered, 2, 5)
         Me.TableLayoutPanel3.Controls.Add(Me.ButtonShippingAddress, 0, 0)
-        Me.TableLayoutPanel3.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TableLayoutPanel3.Dock = System.Windows.Forms.DockStyle.Right
         Me.TableLayoutPanel3.Location = New System.Drawing.Point(0, 0)
         Me.TableLayoutPanel3.Name = "TableLayoutPanel3"
         Me.TableLayoutPanel3.RowCount = 8
@@ -489,11 +489,13 @@ Partial Class frmPOS
         Me.ClientSize = New System.Drawing.Size(828, 334)
         Me.Controls.Add(Me.TableLayoutPanel1)
         Me.Controls.Add(Me.Panel1)
+        Me.Controls.Add(Me.TableLayoutPanel3)
         Me.Name = "frmPOS"
         Me.Tag = "frmPOS"
         Me.Text = "frmPOS"
         Me.Controls.SetChildIndex(Me.Panel1, 0)
         Me.Controls.SetChildIndex(Me.TableLayoutPanel1, 0)
+        Me.Controls.SetChildIndex(Me.TableLayoutPanel3, 0)
         Me.TableLayoutPanel1.ResumeLayout(False)
         Me.Panel2.ResumeLayout(False)
         Me.Panel2.PerformLayout()

@@ -1563,7 +1563,8 @@ GO
 -- is the type's kind (013 VoucherTypes.TypeOfVoucher/VoucherNature); one type per kind, the 9 first rows kept
 -- (Memo is the Memorandum kind), the other kinds as types 10-26.
 -- VoucherTypes (007 DRADERELQueries.VoucherTypeAbbr, SerialNoValidations, the Voucher and tmpVchType views,
--- 009 ImportBridge): the same types under the same IDs, with the abbreviation 004 VoucherType.Abbr gives the kind.
+-- 009 ImportBridge): the same types under the same IDs, with the abbreviation 004 VoucherType.Abbr gives the kind;
+-- and 304, the excise payment (012 VoucherTypes.ExciseReceipts), which its own window enters and no gallery type is.
 SET IDENTITY_INSERT tblPrimaryVoucherType ON;
 INSERT INTO tblPrimaryVoucherType (PkPrimaryID, Primary_VoucherType, fkStatutoryID) VALUES
  (1, 'Contra', 1), (2, 'Credit Note', 1), (3, 'Debit Note', 1), (4, 'Delivery Note', 1), (5, 'Indent', 1), (6, 'Journal', 1),
@@ -1592,7 +1593,7 @@ INSERT INTO VoucherTypes (VoucherTypesID, VoucherTypesAbbr, Name) VALUES
  (12, 'Mfg Plan', 'Mfg Plan'), (13, 'Phy Stk', 'Physical Stock'), (14, 'Purc Order', 'Purchase Order'), (15, 'Purc Quot', 'Purchase Quotation'),
  (16, 'Quotation', 'Quotation'), (17, 'Rcpt Note', 'Receipt Note'), (18, 'Rej In', 'Rejections In'), (19, 'Rej Out', 'Rejections Out'),
  (20, 'Rev Jrnl', 'Reversing Journal'), (21, 'Sales Order', 'Sales Order'), (22, 'Sales Plan', 'Sales Plan'), (23, 'Stk Jrnl', 'Stock Journal'),
- (24, 'Jrnl', 'TDS Journal'), (25, 'Pymt', 'TDS Payment'), (26, 'Stk Jrnl', 'Manufacturing Journal')
+ (24, 'Jrnl', 'TDS Journal'), (25, 'Pymt', 'TDS Payment'), (26, 'Stk Jrnl', 'Manufacturing Journal'), (304, 'Exc Pymt', 'Excise Payment')
 SET IDENTITY_INSERT VoucherTypes OFF
 GO
 -- w17 (001 reports R24-R46): the stock lines of live vouchers as the inventory, order and statutory

@@ -169,7 +169,7 @@ Namespace UI
 
         Public Sub RecentVouchersList()
             Dim rs As New ADODB.Recordset
-            rs.Open("SELECT TOP 10 v.VoucherDate, v.VoucherNumber, COALESCE(t.Name, v.EntityType) AS VoucherType, v.PartyName, v.Amount FROM Vouchers v LEFT JOIN VoucherType t ON t.VoucherType_Id = v.VoucherTypesID WHERE v.IsCancelled = 0 ORDER BY v.VoucherDate DESC, v.VouchersID DESC", GetDestinationProvider() & GetDatabase())
+            rs.Open("SELECT TOP 10 v.VoucherDate, v.VoucherNumber, COALESCE(t.Name, vt.Name, v.EntityType) AS VoucherType, v.PartyName, v.Amount FROM Vouchers v LEFT JOIN VoucherType t ON t.VoucherType_Id = v.VoucherTypesID LEFT JOIN VoucherTypes vt ON vt.VoucherTypesID = v.VoucherTypesID WHERE v.IsCancelled = 0 ORDER BY v.VoucherDate DESC, v.VouchersID DESC", GetDestinationProvider() & GetDatabase())
             If rs.EOF Then
                 FillEmptyRecentVouchersList()
             Else
