@@ -108,6 +108,9 @@ Public Class BaseDlgReportCustomize
         For Each c As Control In Controls.Cast(Of Control)().Where(Function(x) x IsNot BaseTabControl AndAlso x IsNot lblHeader AndAlso x IsNot PnlButtons).ToArray()
             c.Location = New Point(Math.Max(0, c.Left), Math.Max(0, c.Top))
             GridTab.Controls.Add(c)
+        Next
+        ' Those moved and those the designer put on the Options tab itself.
+        For Each c As Control In GridTab.Controls
             ClientSize = New Size(Math.Max(ClientSize.Width, c.Right + 16), Math.Max(ClientSize.Height, c.Bottom + PnlButtons.Height + lblHeader.Height + 40))
         Next
         ClientSize = New Size(Math.Max(ClientSize.Width, 360), Math.Max(ClientSize.Height, 200))

@@ -50,6 +50,7 @@ Imports System.Data.OleDb
 
     Public Sub UpdateReportParameters() Implements IReportCustomizeDialog.UpdateReportParameters
         UpdateMemberVariables(GridTab)
+        If Me.cboStockItemName.SelectedIndex <> -1 Then DisplayOptions.StockItemID = CInt(CType(Me.cboStockItemName.SelectedItem, DictionaryEntry).Key)
     End Sub
 
 #End Region
@@ -60,6 +61,7 @@ Imports System.Data.OleDb
         LoadSelectionBoxesItems()
         'Read fields from DisplayOptions and setup dialog...
         FillStockItemCombo()
+        SelectCombo(Me.cboStockItemName, DisplayOptions.StockItemName & "")
         FillValuationType()
         FillPeriodCombo()
         ' Runs last so the saved settings in DisplayOptions replace the defaults the fill methods

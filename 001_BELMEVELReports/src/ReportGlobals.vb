@@ -53,8 +53,6 @@ Public Module ReportGlobals
 
     ''' <summary>The recordset the reports open their one-off look-ups in.</summary>
     Public gRset As New ADODB.Recordset
-    ''' <summary>The open company's settings record (DateFormat ...), set when the company is opened.</summary>
-    Public gRsetCompany As ADODB.Recordset
 
     ''' <summary>The logged-in user's name.</summary>
     Public ReadOnly Property gUsername() As String

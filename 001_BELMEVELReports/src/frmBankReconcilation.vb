@@ -206,6 +206,7 @@ Partial Public Class frmBankReconcilation
 
         PrepareHeader(dStartrow)
         FillVouchers(dStartrow, VoucherData.VoucherRows)
+        PutBankBalance(dStartrow)
         With Me.GridControl1
             ' RemoveHandler on a handler that is not attached does nothing, so repeated calls are
             ' harmless. After this, leaving the grid no longer runs the base form's CallOnLeave.
@@ -248,6 +249,8 @@ Partial Public Class frmBankReconcilation
         Dim rowchanged As Integer
         DrTotal = 0.0
         CrTotal = 0.0
+        DrTotal1 = 0.0
+        CrTotal1 = 0.0
 
         With Me.GridControl1
             For Each vr As Collection.DayBook.VoucherRow In vrs
@@ -268,6 +271,10 @@ Partial Public Class frmBankReconcilation
                 ' The cheque number is written a second time into column 6. This copy stays
                 ' editable while column 5 is locked.
                 .Item(datarow, ECOL.Cheque_No + iBankCol + 1) = vr.ChequeNo
+                DrTotal += vr.Debit
+                CrTotal += vr.Credit
+                ' The bank has it by the period's end: counted in the balance as per bank (DrTotal1, CrTotal1).
+                If IsDate(vr.BankDate) AndAlso CDate(vr.BankDate) <= DisplayOptions.EndDate Then DrTotal1 += vr.Debit : CrTotal1 += vr.Credit
 
                 ' The row is opened for editing, then every column is locked again except the ID
                 ' (1), the cheque copy (6) and the bank date (7).
@@ -296,6 +303,27 @@ Partial Public Class frmBankReconcilation
 
         End With
 
+    End Sub
+
+    ''' <summary>
+    ''' Below the vouchers (when there are any), read-only rows: the balance as per the company's books (the
+    ''' opening and every line of the period), the amounts the bank has not reflected by the period's end (no
+    ''' bank date, or a later one) and the balance as per bank (AmtAsPerBank: the opening and the lines with a
+    ''' bank date in the period); a debit balance under debit, a credit one under credit.
+    ''' </summary>
+    Private Sub PutBankBalance(ByRef datarow As Integer)
+        If VoucherData.VoucherRows.Count = 0 Then Exit Sub
+        AmtAsPerBank = StoredOpening + DrTotal1 - CrTotal1
+        Dim books As Decimal = StoredOpening + DrTotal - CrTotal
+        With Me.GridControl1
+            For Each line As KeyValuePair(Of String, Decimal) In New Dictionary(Of String, Decimal) From {{"Balance as per Company Books", books}, {"Amounts not reflected in Bank", books - AmtAsPerBank}, {"Balance as per Bank", AmtAsPerBank}}
+                If .RowCount < datarow Then .RowCount = datarow
+                .Item(datarow, ECOL.PARTICULARS) = line.Key
+                .Item(datarow, If(line.Value < 0, ECOL.CrAmount, ECOL.DrAmount)) = Math.Abs(line.Value)
+                .Rows(datarow).ReadOnly = True
+                datarow += 1
+            Next
+        End With
     End Sub
 
     ''' <summary>
@@ -330,11 +358,22 @@ Partial Public Class frmBankReconcilation
             Dim rowCount As Integer = .RowCount
 
 
-            dateformat = gRsetCompany!DateFormat
+            dateformat = gDateFormat
+            ' A voucher row (its ID in the first column) with a date in Bank Date stores it with the cheque
+            ' number (the editable copy); the date as the reports show dates, else as the culture reads it.
+            For i As Integer = 1 To rowCount
+                DateValue = .Item(i, ECOL.Bank_Date).Text
+                IsDateValid = Date.TryParseExact(DateValue, dateformat, Nothing, Globalization.DateTimeStyles.None, LastUpdate) OrElse Date.TryParse(DateValue, LastUpdate)
+                If IsDateValid Then UpdateRecords(.Item(i, ECOL.ID).Text, LastUpdate, .Item(i, ECOL.Cheque_No + 1).Text)
+            Next
         End With
+        ' Read again: the bank dates as stored and the balance as per bank.
+        SetParam1(Me.DisplayOptions)
+        RefreshReport(Me)
     End Sub
     ''' <summary>
-    ''' Writes the bank date and cheque number back to trnVoucher. An empty VchId skips the update.
+    ''' Writes the bank date and cheque number back to trnVoucher (Company.sql: the view over Vouchers). An
+    ''' empty VchId skips the update.
     ''' </summary>
     Private Sub UpdateRecords(ByVal VchId As String, ByVal BankDate As Date, ByVal ChequeNumber As String)
         If VchId <> "" Then
@@ -412,8 +451,8 @@ Partial Public Class frmBankReconcilation
 
     ''' <summary>
     ''' The bank ledger's lines (DayBookAccKey; else the first ledger of the Bank Accounts group) on
-    ''' the vouchers of the period, oldest first: the other ledger, cheque number, the amount the bank
-    ''' was debited or credited; StoredOpening becomes the bank's balance before the period (with its opening balance).
+    ''' the vouchers of the period, oldest first: the other ledger, cheque number, bank date (as saved from the grid), the
+    ''' amount the bank was debited or credited; StoredOpening becomes the bank's balance before the period (with its opening balance).
     ''' </summary>
     Private Function GetBankVouchers() As Collection.DayBook.VoucherData
         Dim db As New DBMisc()
@@ -423,13 +462,13 @@ Partial Public Class frmBankReconcilation
         If ledgerID Is Nothing OrElse IsDBNull(ledgerID) Then Return data
         StoredOpening = CDec(db.ExecuteQueryReturnField("SELECT ISNULL(SUM(CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END), 0) FROM AccountingAllocationsWithOpening a INNER JOIN VouchersWithOpening v ON v.VouchersID = a.VouchersID WHERE v.IsCancelled = 0 AND a.LedgerID = @p0 AND v.VoucherDate < @p1", CInt(ledgerID), DisplayOptions.StartDate))
         Dim dt As DataTable = db.GetDataTableSQL(
-            "SELECT v.VouchersID, v.VoucherDate, v.EntityType, v.ChequeNumber, a.DeemedPositive, a.Amount, " &
+            "SELECT v.VouchersID, v.VoucherDate, v.EntityType, v.ChequeNumber, v.BankDate, a.DeemedPositive, a.Amount, " &
             "(SELECT TOP 1 l.Name FROM AccountingAllocations o INNER JOIN LEDGER l ON l.ID = o.LedgerID WHERE o.VouchersID = v.VouchersID AND o.LedgerID <> a.LedgerID) AS Particulars " &
             "FROM AccountingAllocations a INNER JOIN Vouchers v ON v.VouchersID = a.VouchersID " &
             "WHERE v.IsCancelled = 0 AND a.LedgerID = @p0 AND v.VoucherDate >= @p1 AND v.VoucherDate <= @p2 ORDER BY v.VoucherDate, v.VouchersID",
             CInt(ledgerID), DisplayOptions.StartDate, DisplayOptions.EndDate)
         For Each r As DataRow In dt.Rows
-            Dim vr As New Collection.DayBook.VoucherRow With {.ID = CInt(r("VouchersID")), .Date_Renamed = CDate(r("VoucherDate")), .Ledgername = r("Particulars").ToString(), .Vchtype = r("EntityType").ToString(), .ChequeNo = r("ChequeNumber").ToString()}
+            Dim vr As New Collection.DayBook.VoucherRow With {.ID = CInt(r("VouchersID")), .Date_Renamed = CDate(r("VoucherDate")), .Ledgername = r("Particulars").ToString(), .Vchtype = r("EntityType").ToString(), .ChequeNo = r("ChequeNumber").ToString(), .BankDate = If(IsDBNull(r("BankDate")), "", CDate(r("BankDate")).ToString(gDateFormat))}
             If CBool(r("DeemedPositive")) Then vr.Debit = CDec(r("Amount")) Else vr.Credit = CDec(r("Amount"))
             data.VoucherRows.Add(vr)
         Next

@@ -17,8 +17,12 @@ Public Class frmStockItemMonthlySummary
         Controls.Add(grd)
     End Sub
 
+    ''' <summary>The period from the books' first stock movement to their last (today when there is none): the options dialog shows it, and
+    ''' each item picked there has its months in it.</summary>
     Public Overrides Sub SetParam(Optional ByVal fileName As String = "")
-        SetParam(New ParamItemMonthlySummary With {.ShowGoodsIn = True, .ShowGoodsOut = True, .ShowClosingBalance = True, .ShowQty = True, .ShowValue = True})
+        Dim span As DataRow = New DBMisc().GetDataTableSQL("SELECT MIN(VoucherDate) AS FirstDate, MAX(VoucherDate) AS LastDate FROM StockVoucherLines WHERE Direction <> 0").Rows(0)
+        SetParam(New ParamItemMonthlySummary With {.ShowGoodsIn = True, .ShowGoodsOut = True, .ShowClosingBalance = True, .ShowQty = True, .ShowValue = True,
+                 .StartDate = If(IsDBNull(span("FirstDate")), Today, CDate(span("FirstDate"))), .EndDate = If(IsDBNull(span("LastDate")), Today, CDate(span("LastDate")))})
     End Sub
 
     Public Overrides Sub SetParam(ByVal Options As Object)

@@ -168,6 +168,46 @@ namespace SqlServer
             using (var c = conn.CreateCommand()) { c.CommandText = sql; c.ExecuteNonQuery(); }
         }
 
+        // SQL Server updates a view's rows in the table its columns come from; SQLite needs an INSTEAD OF
+        // trigger for that. One is made for each table whose key the view shows: an UPDATE of the view's
+        // other columns of that table writes them to the table's row with that key.
+        void UpdatableView(Tok view)
+        {
+            if (!view.IsName) return;
+            try
+            {
+                var tables = new Dictionary<string, List<string[]>>(StringComparer.OrdinalIgnoreCase);
+                var keys = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
+                using (var c = conn.CreateCommand())
+                {
+                    c.CommandText = "SELECT * FROM \"" + view.Text.Replace("\"", "\"\"") + "\" LIMIT 0";
+                    using (var r = c.ExecuteReader())
+                        foreach (System.Data.DataRow info in r.GetSchemaTable().Rows)
+                        {
+                            string table = info["BaseTableName"] as string, column = info["BaseColumnName"] as string, name = info["ColumnName"] as string;
+                            if (string.IsNullOrEmpty(table) || string.IsNullOrEmpty(column)) continue;
+                            if (info["IsKey"] is bool && (bool)info["IsKey"]) { if (!keys.ContainsKey(table)) keys[table] = column + "\u0001" + name; continue; }
+                            if (!tables.ContainsKey(table)) tables[table] = new List<string[]>();
+                            if (!tables[table].Any(x => x[0].Equals(column, StringComparison.OrdinalIgnoreCase))) tables[table].Add(new[] { column, name });
+                        }
+                }
+                Func<string, string> q = x => "\"" + x.Replace("\"", "\"\"") + "\"";
+                foreach (var table in tables.Keys.Where(keys.ContainsKey))
+                {
+                    using (var c = conn.CreateCommand())
+                    {
+                        // a key of one column only: it names one row
+                        c.CommandText = "SELECT COUNT(*) FROM pragma_table_info(@t) WHERE pk > 0"; c.Parameters.AddWithValue("@t", table);
+                        if (Convert.ToInt64(c.ExecuteScalar()) != 1) continue;
+                    }
+                    var key = keys[table].Split('\u0001');
+                    Exec("CREATE TRIGGER " + q(view.Text + "_update_" + table) + " INSTEAD OF UPDATE OF " + string.Join(", ", tables[table].Select(x => q(x[1]))) + " ON " + q(view.Text) +
+                        " BEGIN UPDATE " + q(table) + " SET " + string.Join(", ", tables[table].Select(x => q(x[0]) + " = NEW." + q(x[1]))) + " WHERE " + q(key[0]) + " = OLD." + q(key[1]) + "; END");
+                }
+            }
+            catch (Exception) { }
+        }
+
         // ---------------- entry points from the connection ----------------
 
         public void Batch(string text, TdsWriter writer)
@@ -856,7 +896,7 @@ namespace SqlServer
                 Query(new List<Tok> { Translator.Raw("DROP VIEW IF EXISTS"), t[2] }, 0);
                 var q = new List<Tok> { Translator.Raw("CREATE") }; q.AddRange(t.Skip(1)); t = q;
             }
-            if (what == "VIEW") { t = t.Where(x => !x.Is("SCHEMABINDING")).ToList(); int wi = t.FindIndex(x => x.Is("WITH")); if (wi > 0 && wi < IndexAtDepth0(t, "AS")) t.RemoveAt(wi); Query(t, 0); return; }
+            if (what == "VIEW") { t = t.Where(x => !x.Is("SCHEMABINDING")).ToList(); int wi = t.FindIndex(x => x.Is("WITH")); if (wi > 0 && wi < IndexAtDepth0(t, "AS")) t.RemoveAt(wi); Query(t, 0); UpdatableView(t[IndexAtDepth0(t, "AS") - 1]); return; }
             if (what == "TABLE" && create) { Query(Schema.CreateTable(t), 0); return; }
             if (what == "TABLE" && alter)
             {

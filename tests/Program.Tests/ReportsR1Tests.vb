@@ -105,7 +105,8 @@ Public Class ReportsR1Tests
                      Dim report As IReportForm = CType(Open("BankReconcilation"), IReportForm)
                      report.SetParam(New ParamDayBook With {.FromDate = New Date(2026, 12, 1), .ToDate = New Date(2026, 12, 31)})
                      report.UpdateReport()
-                     Assert.Equal(New String() {"Opening Balance 0", "Cash 25000.0000 0", "Rent 0 10000.0000", "Ravi Traders 12000.0000 0"}, Rows(CType(Field(report, "GridControl1"), Syncfusion.Windows.Forms.Grid.GridControl), 3, 8, 9).Select(Function(x) x.Trim()).ToArray())
+                     Assert.Equal(New String() {"Opening Balance 0", "Cash 25000.0000 0", "Rent 0 10000.0000", "Ravi Traders 12000.0000 0",
+                                                   "Balance as per Company Books 27000.0000", "Amounts not reflected in Bank 27000.0000", "Balance as per Bank 0"}, Rows(CType(Field(report, "GridControl1"), Syncfusion.Windows.Forms.Grid.GridControl), 3, 8, 9).Select(Function(x) x.Trim()).ToArray())
                      Assert.Equal("Particulars Debit", CType(Field(report, "GridControl1"), Syncfusion.Windows.Forms.Grid.GridControl)(0, 3).Text & " " & CType(Field(report, "GridControl1"), Syncfusion.Windows.Forms.Grid.GridControl)(0, 8).Text)
                      Assert.True(CType(Field(report, "GridControl1"), Control).Visible)
                      ' F12: the bank ledger from the options' list, over November.

@@ -1409,6 +1409,12 @@ CREATE VIEW bs_is AS SELECT GroupID AS bsikey, 0 AS unique_key, Name AS groupnam
 GO
 CREATE VIEW bs_is_a_c AS SELECT ID AS bsi_key, 0 AS bsi_unique_key, ParentID AS bsi_group_key, Name AS bsi_name FROM LEDGER
 GO
+-- The bank dates and cheque numbers typed in the bank reconciliation: its UpdateRecords writes them onto the
+-- vouchers through trnVoucher (VchId the voucher's ID); its GetBankVouchers reads them back with the bank's lines.
+ALTER TABLE Vouchers ADD BankDate datetime NULL
+GO
+CREATE VIEW trnVoucher AS SELECT VouchersID AS VchId, BankDate, ChequeNumber AS ChequeNo FROM Vouchers
+GO
 -- w10 (010 shell and 004 core): the scheduled tasks and their triggers (004 ScheduledTasks, DSTasks), the
 -- reminders the calendar's appointments make and the main window's timer runs.
 CREATE TABLE Tasks (TaskName nvarchar(255) NOT NULL PRIMARY KEY, ID int NULL, Type int NULL, Comment nvarchar(1000) NULL, AccountInformation nvarchar(255) NULL, ApplicationName nvarchar(255) NULL, Creator nvarchar(255) NULL, Flags nvarchar(255) NULL, IsSystem bit NULL, Parameters varbinary(max) NULL, Priority int NULL, TaskFlags int NULL, WorkingDirectory nvarchar(255) NULL)
