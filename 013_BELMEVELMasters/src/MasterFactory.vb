@@ -104,6 +104,8 @@ Public Class MasterFactory
         Dim f As System.Windows.Forms.Form
         If t Is GetType(frmCurrency) Then
             f = New frmCurrency(sWID)
+        ElseIf t Is GetType(frmAddress) Then
+            f = New frmAddress(Nothing)
         Else
             f = CType(Activator.CreateInstance(t, True), System.Windows.Forms.Form)
         End If
