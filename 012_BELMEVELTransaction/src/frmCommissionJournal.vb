@@ -552,6 +552,11 @@ Public Class frmCommissionJournal
         End Try
 
         Common.Log("Receipt", "Added", True)
+        If Not IsInEditMode Then
+            Using numbering As New Global.BELMEVEL.NumberingVoucher()
+                numbering.ReNumberVoucherWhenVoucherInsert(voucher.ID)
+            End Using
+        End If
 
         MyBase.ISavedVoucher(voucher.ID)
         Common.ISavedVoucherHelper(ENUM_VOUCHER_TYPES.CommissionJournal, voucher.VoucherNumber)
@@ -848,6 +853,7 @@ Public Class frmCommissionJournal
 #Region " DTP_VoucherDate_Validating "
     Private Sub DTP_VoucherDate_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles DTP_VoucherDate.Validating
         Me.lblDayOfWeek.Text = Me.DateOfWeek(Me.DTP_VoucherDate.Value)
+        If Not IsInEditMode Then txtVoucherNo.Text = GetNewVoucherNumber(DTP_VoucherDate.Value, VoucherTypeID)
         Me.lblDayOfWeek.LayoutStyle = Syncfusion.Windows.Forms.Tools.AutoLabelLayoutStyle.Stack
     End Sub
 #End Region

@@ -650,6 +650,9 @@ Err_Handler:
 
         ' CommitTrans runs whether or not the master insert reported success.
         CommitTrans()
+        Using numbering As New Global.BELMEVEL.NumberingVoucher()
+            numbering.ReNumberVoucherWhenVoucherInsert(Me.VouchersID)
+        End Using
 
         OnMasterSave(New MasterSaveEventArgs(Me.VouchersID, Me.ChequeNumber, Me.ChequeDate, Me.Voucher.VoucherDate, Me.txt_Narration.Text, Me.Voucher.TotalAmount) With {.AccountingAllocationID = iPartyAALID})
 

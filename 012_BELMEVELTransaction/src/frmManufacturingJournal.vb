@@ -488,6 +488,11 @@ Partial Public Class frmManufacturingJournal
             ShowErrorMsgBox(ex.Message)
             Exit Sub
         End Try
+        If Not IsInEditMode Then
+            Using numbering As New Global.BELMEVEL.NumberingVoucher()
+                numbering.ReNumberVoucherWhenVoucherInsert(MfgJournal.ID)
+            End Using
+        End If
         OnMasterSave(New BELMEVEL.MasterSaveEventArgs With {.VouchersID = MfgJournal.ID, .Success = True})
         LoadVoucher(0)
     End Sub
@@ -718,8 +723,8 @@ Partial Public Class frmManufacturingJournal
     Private Sub DTP_MfdOn_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
     End Sub
 
-    Private Sub DTP_VoucherDate_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
-
+    Private Sub DTP_VoucherDate_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles DTP_VoucherDate.Validated
+        If Not IsInEditMode Then txtVoucherNo.Text = GetNewVoucherNumber(DTP_VoucherDate.Value, VoucherTypeID)
     End Sub
 
     Private Sub DTP_Effectivedate_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)

@@ -313,7 +313,7 @@ Public Class frmPhysicalStock
     ''' </summary>
     Private Sub DisplayNewVoucherNumber()
         If objVoucher.Voucher_Number = "" Then
-            txtVoucherNo.Text = objVoucher.New_VoucherNumber()
+            txtVoucherNo.Text = objVoucher.New_VoucherNumber(VoucherTypeID)
             objVoucher.Voucher_Number = txtVoucherNo.Text
         End If
     End Sub
@@ -647,7 +647,7 @@ Public Class frmPhysicalStock
             PhysicalStock = objVoucher.CreateObject()
             PhysicalStock.VoucherTypeID = VoucherTypeID
             PhysicalStock.VoucherDate = Today
-            PhysicalStock.VoucherNumber = If(objVoucher.New_VoucherNumber(), String.Empty)
+            PhysicalStock.VoucherNumber = If(objVoucher.New_VoucherNumber(VoucherTypeID), String.Empty)
         Else
             PhysicalStock = CType(DRADEREL.Voucher.GetVoucher(iVouchersID), PhysicalStock)
             VoucherTypeID = PhysicalStock.VoucherTypeID
@@ -739,6 +739,11 @@ Public Class frmPhysicalStock
         End With
         Try
             PhysicalStock.Save()
+            If Not IsInEditMode Then
+                Using numbering As New Global.BELMEVEL.NumberingVoucher()
+                    numbering.ReNumberVoucherWhenVoucherInsert(PhysicalStock.ID)
+                End Using
+            End If
             OnMasterSave(New MasterSaveEventArgs With {.VouchersID = PhysicalStock.ID, .Success = True})
             LoadVoucher(0)
         Catch ex As ApplicationException
@@ -947,6 +952,7 @@ Public Class frmPhysicalStock
     End Sub
 
     Private Sub DTP_VoucherDate_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles DTP_VoucherDate.LostFocus
+        If Not IsInEditMode Then txtVoucherNo.Text = GetNewVoucherNumber(DTP_VoucherDate.Value, VoucherTypeID)
 
     End Sub
 
@@ -1037,8 +1043,8 @@ Public Class frmPhysicalStock
         End Sub
 
         ''' <summary>The next number of the physical stock voucher type.</summary>
-        Public Function New_VoucherNumber() As String
-            Return Global.BELMEVEL.NumberingVoucher.GetNewVoucherNumber(Today, VoucherTypes.PhysicalStock)
+        Public Function New_VoucherNumber(ByVal voucherTypeID As Integer) As String
+            Return Global.BELMEVEL.NumberingVoucher.GetNewVoucherNumber(Today, voucherTypeID)
         End Function
 
         ''' <summary>Deletes the saved voucher (Vouchers row) and forgets it.</summary>

@@ -704,6 +704,11 @@ Partial Public Class frmStockJournal
         End With
         Try
             StockJournal.Save()
+            If Not IsInEditMode Then
+                Using numbering As New Global.BELMEVEL.NumberingVoucher()
+                    numbering.ReNumberVoucherWhenVoucherInsert(StockJournal.ID)
+                End Using
+            End If
             StockJournal.IsSaved = True
             OnMasterSave(New BELMEVEL.MasterSaveEventArgs With {.VouchersID = StockJournal.ID, .Success = True})
             LoadVoucher(0)
@@ -1238,6 +1243,7 @@ Partial Public Class frmStockJournal
     End Sub
 
     Private Sub DTP_VoucherDate_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DTP_VoucherDate.Validated
+        If Not IsInEditMode Then GetVoucherNumber(True)
 
         Me.lbl_DayofWeek.Text = Utilities.DayofWeek(1, CDate(Me.DTP_VoucherDate.Value(Me.Document.VoucherType.ApplicableFrom)))
     End Sub
