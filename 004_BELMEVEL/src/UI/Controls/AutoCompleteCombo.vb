@@ -174,6 +174,18 @@ Public Class AutoCompleteCombo
     Public Property UpperCase As Boolean
     Public Property CaseSensitive As Boolean
     Public Property SelectedValueDefault As Object
+    ''' <summary>
+    ''' As on Windows, a list drawn by the box itself sizes its rows by its font and keeps this height
+    ''' for owner-drawn lists only (Mono cut the rows to the designers' 13 and drew no text in them).
+    ''' </summary>
+    Public Shadows Property ItemHeight As Integer
+        Get
+            Return MyBase.ItemHeight
+        End Get
+        Set(ByVal value As Integer)
+            If DrawMode <> DrawMode.Normal Then MyBase.ItemHeight = value
+        End Set
+    End Property
     ''' <summary>The key of the name chosen (the selected value as a whole number); none when nothing is chosen.</summary>
     Public ReadOnly Property AcNmPk As Integer?
         Get
