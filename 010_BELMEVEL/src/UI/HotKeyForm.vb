@@ -25,6 +25,15 @@ Namespace UI
         End Function
 
         ''' <summary>
+        ''' A modal box over the form has closed (it had disabled the form): the form gives the keyboard
+        ''' back to its active window, as Windows does; Mono leaves it with no window, so no key came in.
+        ''' </summary>
+        Protected Overrides Sub OnEnabledChanged(ByVal e As EventArgs)
+            MyBase.OnEnabledChanged(e)
+            If Enabled Then BeginInvoke(New MethodInvoker(Sub() If Enabled Then Activate()))
+        End Sub
+
+        ''' <summary>
         ''' A closing MDI child hands the keyboard back to the form and raises MdiChildActivate (as
         ''' Windows does; Mono does neither), so with no child left the hot keys still reach the form.
         ''' </summary>

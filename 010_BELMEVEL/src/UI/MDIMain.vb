@@ -268,6 +268,8 @@ Partial Public Class MDIMain
         Search
         Customize
         Print
+        CloseWindow
+        CloseAllWindows
     End Enum
 
     Private Sub MDIMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
@@ -301,12 +303,6 @@ Partial Public Class MDIMain
                     Call BELMEVELApplication_OnAboutForm(Nothing, Nothing)
                 ElseIf e.Control Then
                     Call ShowHelp(BELMEVEL.Resources.CCaptionTPlusPlus)
-                End If
-            Case e.KeyCode.W
-                If e.Alt And e.Control Then
-                    Call CloseAllWiindows()
-                ElseIf e.Alt Then
-                    Call CloseActiveWindow()
                 End If
         End Select
     End Sub
@@ -394,6 +390,13 @@ Partial Public Class MDIMain
         'Ctrl+P: the active report's print preview
         kb = New HotKey(Keys.P, False, True, False, True)
         kb.Tag = Accelerators.Print
+        Me.RegisterHotKey(kb)
+        'Alt W, Ctrl+Alt W: close the active window, all windows (as hot keys they come also from a report's grid, which keeps the other keys)
+        kb = New HotKey(Keys.W, True, False, False, True)
+        kb.Tag = Accelerators.CloseWindow
+        Me.RegisterHotKey(kb)
+        kb = New HotKey(Keys.W, True, True, False, True)
+        kb.Tag = Accelerators.CloseAllWindows
         Me.RegisterHotKey(kb)
     End Sub
 
@@ -561,14 +564,10 @@ Partial Public Class MDIMain
 
     Private Sub HandleEmails(ByVal sender As BELMEVEL.Task)
     End Sub
-    ''' <summary>A reminder's time has come (raised on the task thread): it is shown over the main window,
-    ''' which takes the keyboard back when it is closed (Mono hands it to no window, and the hot keys went nowhere).</summary>
+    ''' <summary>A reminder's time has come (raised on the task thread): it is shown over the main window.</summary>
     Private Sub HandleReminder(ByVal sender As BELMEVEL.Task, ByVal Trigger As BELMEVEL.DSTasks.TriggersRow)
         Dim text As String = sender.Row.TaskName & If(sender.Row.IsCommentNull, "", vbCrLf & sender.Row.Comment)
-        BeginInvoke(New MethodInvoker(Sub()
-                                          MessageBox.Show(Me, text, "Reminder", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                                          Focus()
-                                      End Sub))
+        BeginInvoke(New MethodInvoker(Sub() MessageBox.Show(Me, text, "Reminder", MessageBoxButtons.OK, MessageBoxIcon.Information)))
     End Sub
 
     Private Sub HandleNotify(ByVal sender As BELMEVEL.Task, ByVal Trigger As BELMEVEL.DSTasks.TriggersRow)
@@ -725,6 +724,10 @@ eh:
                 If TypeOf ActiveMdiChild Is ICustomizable Then CType(ActiveMdiChild, ICustomizable).ShowCustomize(eTabIndex.DISPLAY)
             Case Accelerators.Print
                 mnuPrint_Click(sender, EventArgs.Empty)
+            Case Accelerators.CloseWindow
+                CloseActiveWindow()
+            Case Accelerators.CloseAllWindows
+                CloseAllWiindows()
             Case Else
                 ProcessNavigateCommand(accl)
         End Select
