@@ -108,7 +108,7 @@ Imports BELMEVEL.Reports.DoubleEntry
     Private Function DataGenerate(ByVal options As ParamBalanceSheet) As Data
         Dim data As New Data With {.Left = New Column("Liabilities"), .Right = New Column("Assets")}
         Dim groups As DataTable = New DBMisc().GetDataTableSQL("SELECT GroupID, ParentID, Name, Nature FROM [Group]")
-        Dim root As Func(Of Object, DataRow) = Function(id) groups.Select("GroupID = " & CInt(id)).FirstOrDefault()
+        Dim root As Func(Of Object, DataRow) = Function(id) groups.Select("GroupID = " & Val(id & "")).FirstOrDefault()
         Dim dt As DataTable = New DBMisc().GetDataTableSQL(
             "SELECT l.ParentID, l.Name, SUM(CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END) AS Amount " &
             "FROM AccountingAllocationsWithOpening a INNER JOIN VouchersWithOpening v ON v.VouchersID = a.VouchersID INNER JOIN LEDGER l ON l.ID = a.LedgerID " &

@@ -191,7 +191,7 @@ Imports ADODB
             "FROM AccountingAllocationsWithOpening a INNER JOIN VouchersWithOpening v ON v.VouchersID = a.VouchersID INNER JOIN LEDGER l ON l.ID = a.LedgerID " &
             "WHERE v.IsCancelled = 0 AND v.IsOptional = 0 AND v.VoucherDate <= @p1 GROUP BY l.ParentID, l.Name ORDER BY l.Name", DisplayOptions.StartDate, DisplayOptions.EndDate)
         For Each r As System.Data.DataRow In dt.Rows
-            Dim g As System.Data.DataRow = groups.Select("GroupID = " & CInt(r("ParentID"))).FirstOrDefault()
+            Dim g As System.Data.DataRow = groups.Select("GroupID = " & Val(r("ParentID") & "")).FirstOrDefault()
             While g IsNot Nothing AndAlso CInt(g("ParentID")) <> 0
                 g = groups.Select("GroupID = " & CInt(g("ParentID"))).FirstOrDefault()
             End While

@@ -183,7 +183,7 @@ Public Class frmRatioAnalysis
             "FROM AccountingAllocationsWithOpening a INNER JOIN VouchersWithOpening v ON v.VouchersID = a.VouchersID INNER JOIN LEDGER l ON l.ID = a.LedgerID " &
             "WHERE v.IsCancelled = 0 AND v.IsOptional = 0 AND v.VoucherDate <= @p1 GROUP BY l.ParentID", DisplayOptions.StartDate, DisplayOptions.EndDate)
         For Each r As DataRow In dt.Rows
-            Dim g As DataRow = groups.Select("GroupID = " & CInt(r("ParentID"))).FirstOrDefault()
+            Dim g As DataRow = groups.Select("GroupID = " & Val(r("ParentID") & "")).FirstOrDefault()
             While g IsNot Nothing
                 Dim income As Boolean = Not IsDBNull(g("Nature")) AndAlso (CInt(g("Nature")) = 2 OrElse CInt(g("Nature")) = 3)
                 dicGroupTotal(CInt(g("GroupID"))) = CDec(If(dicGroupTotal(CInt(g("GroupID"))), 0D)) + CDec(r(If(income, "Period", "Closing")))
