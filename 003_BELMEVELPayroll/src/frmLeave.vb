@@ -31,8 +31,7 @@ Friend Class frmLeave : Inherits MasterBaseNew : Implements IDataEntry, IWindowI
         Dim i As ILeave = TCModel.CreateClass(GetType(ILeave))
         i.ID = 0
         MyBase.CreateNew()
-        ' Listed again, so none is chosen: on the list as it was, -1 falls back to its first record under Mono and the save would rename it.
-        FillList(Nothing)
+        cmbUnderView.SelectedIndex = -1
     End Sub
 
     Public Sub DeleteEntry() Implements BELMEVEL.IDataEntry.DeleteEntry

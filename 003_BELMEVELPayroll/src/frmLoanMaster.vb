@@ -22,8 +22,7 @@ Friend Class frmLoanMaster : Inherits MasterBaseNew : Implements IDataEntry, IWi
         Dim c As ILoan = TCModel.CreateClass(GetType(ILoan))
         c.ID = 0
         MyBase.CreateNew()
-        ' Listed again, so none is chosen: on the list as it was, -1 falls back to its first record under Mono and the save would rename it.
-        FillList(Nothing)
+        cmbUnderView.SelectedIndex = -1
         Me.TxtName.Text = ""
     End Sub
 

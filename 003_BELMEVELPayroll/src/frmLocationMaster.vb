@@ -23,8 +23,7 @@ Friend Class frmLocationMaster : Inherits MasterBaseNew : Implements IDataEntry,
         Dim i As ILocation = TCModel.CreateClass(GetType(ILocation))
         i.ID = 0
         MyBase.CreateNew()
-        ' Listed again, so none is chosen: on the list as it was, -1 falls back to its first record under Mono and the save would rename it.
-        FillList(Nothing)
+        cmbUnderView.SelectedIndex = -1
         Me.TxtName.Text = ""
     End Sub
 

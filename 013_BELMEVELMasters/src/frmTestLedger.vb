@@ -265,8 +265,6 @@ Partial Public Class frmTestLedger
         ledger.Name = "Ledger"
         txtName.Text = ""
         cmbGroups.SelectedIndex = -1
-        ' Twice: from a chosen group, the bound list moves to its first row on the first -1 (Mono).
-        cmbGroups.SelectedIndex = -1
         ShowLedgerValues(ledger)
 
         FillCalcMethodCombo()

@@ -186,6 +186,19 @@ Public Class AutoCompleteCombo
             If DrawMode <> DrawMode.Normal Then MyBase.ItemHeight = value
         End Set
     End Property
+    ''' <summary>
+    ''' -1 leaves nothing chosen, as on Windows: on a data-bound list Mono moves back to its first row
+    ''' on the first -1, so it is set a second time.
+    ''' </summary>
+    Public Overrides Property SelectedIndex As Integer
+        Get
+            Return MyBase.SelectedIndex
+        End Get
+        Set(ByVal value As Integer)
+            MyBase.SelectedIndex = value
+            If value = -1 AndAlso MyBase.SelectedIndex <> -1 Then MyBase.SelectedIndex = -1
+        End Set
+    End Property
     ''' <summary>The key of the name chosen (the selected value as a whole number); none when nothing is chosen.</summary>
     Public ReadOnly Property AcNmPk As Integer?
         Get
