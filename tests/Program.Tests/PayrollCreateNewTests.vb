@@ -58,18 +58,13 @@ Public Class PayrollCreateNewTests
                                        Dim navigator As MonthCalendar = CType(Field(f, "dtNavigator"), MonthCalendar)
                                        For Each holiday As KeyValuePair(Of Date, String) In {New KeyValuePair(Of Date, String)(New Date(Today.Year, 10, 2), "Gandhi Jayanti"), New KeyValuePair(Of Date, String)(New Date(Today.Year, 11, 1), "State Day")}
                                            navigator.SetDate(holiday.Key)
-                                           Raise(navigator, "OnDateSelected", New DateRangeEventArgs(holiday.Key, holiday.Key))
-                                           Raise(CType(Field(f, "sControl"), Control), "OnClick", EventArgs.Empty)
+                                           PayrollMoreTests.Raise(navigator, "OnDateSelected", New DateRangeEventArgs(holiday.Key, holiday.Key))
+                                           PayrollMoreTests.Raise(CType(Field(f, "sControl"), Control), "OnClick", EventArgs.Empty)
                                            CType(Field(f, "txtHoliday"), Control).Text = holiday.Value
                                            Press(f, Keys.Control Or Keys.S)
                                        Next
                                        f.Close()
                                    End Sub)
         Assert.Equal(2, db.Query("HomeCo", "SELECT m.ID FROM HolidayDetl d JOIN HolidayMaster m ON m.ID = d.HolidayMasterID WHERE m.Description IN ('Gandhi Jayanti', 'State Day')").Rows.Count)
-    End Sub
-
-    ''' <summary>Runs control c's protected handler name (as the user's action raises it).</summary>
-    Private Shared Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
-        c.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})
     End Sub
 End Class

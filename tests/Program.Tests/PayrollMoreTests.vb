@@ -260,7 +260,7 @@ Public Class PayrollMoreTests
     End Sub
 
     ''' <summary>Runs control c's protected handler name (as the user's action raises it).</summary>
-    Private Shared Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
+    Friend Shared Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
         c.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})
     End Sub
 End Class

@@ -55,7 +55,8 @@ Public Class ShellTests
     End Sub
 
     <Fact>
-    Public Sub FileOpenClosesTheCompanyAndGoesBackToTheStartScreen()
+    Public Sub FileOpenWithSeveralWindowsOpenAsksEachQuestionOnceAndGoesToTheStartScreen()
+        ' Each question comes once, then the company is closed and the start screen follows (issue 31 item 1).
         Dim companies As New BELMEVEL.CompanyCollection
         companies.OpenCompany("HomeCo", True)
         Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)
@@ -63,8 +64,24 @@ Public Class ShellTests
         Try
             main.Show()
             Application.DoEvents()
-            Answering(Sub(f) f.DialogResult = DialogResult.Yes, Sub() MenuEntry(main, "&File", "&Open").PerformClick())
+            ' The toolbar's Home, the home page's Calendar, the masters and reports galleries and a report.
+            GetType(MDIMain).GetMethod("MoneyToolBar_ButtonClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, New Object() {"Home"})
+            Dim home As Form = main.MdiChildren.Single(Function(f) f.GetType().Name = "frmHomePage")
+            Dim tasks As Object = ScreenDriving.Field(home, "xpCommonTasks")
+            Dim calendar As Object = CType(tasks.TaskItems, IEnumerable).Cast(Of Object)().Single(Function(i) CStr(i.Tag) = "Calendar")
+            home.GetType().GetMethod("xpCommonTasks_ItemClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(home, New Object() {tasks, calendar})
+            Press(main, Keys.Alt Or Keys.M)
+            OpenGalleryEntry(Of ReportForm)(main, Keys.Alt Or Keys.R, "DayBook")
+            Assert.Equal(5, main.MdiChildren.Length)
 
+            Dim asked As New List(Of Form)
+            ScreenDriving.Answering(Sub(f)
+                                        If Not asked.Contains(f) Then asked.Add(f)
+                                        f.DialogResult = DialogResult.Yes
+                                    End Sub, Sub() MenuEntry(main, "&File", "&Open").PerformClick())
+            Application.DoEvents()
+
+            Assert.Equal(2, asked.Count)
             Assert.True(main.IsDisposed)
             Assert.Empty(companies)
             Assert.Equal("frmPickATask", StartUpWizard.NextScreen.Handler)
