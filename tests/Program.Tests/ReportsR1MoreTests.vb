@@ -52,7 +52,7 @@ Partial Public Class ReportsR1Tests
         AddBillINV1()
         WithMain(Sub(main)
                      Dim report As Form = Open("BillsReceivables")
-                     Assert.Equal({"Ravi Traders", "12/15/2026 INV-1 0 8000 Dr", "Sub Total 8000 Dr"}, Rows(Grid(report, "grd"), 4, 5, 7, 8, 9, 10).Skip(1).Select(Function(x) String.Join(" ", x.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries))))
+                     Assert.Equal({"Ravi Traders", "12/15/2026 INV-1 " & (Today - New Date(2026, 12, 15)).Days & " 8000 Dr", "Sub Total 8000 Dr"}, Rows(Grid(report, "grd"), 4, 5, 7, 8, 9, 10).Skip(1).Select(Function(x) String.Join(" ", x.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries))))
                      Customize(main, Sub(dlg) Period(dlg, New Date(2026, 1, 1), New Date(2026, 12, 14)))
                      Assert.Equal(0D, Grid(report, "grdGT").Float(0, 9))
                      ' The bills payable: F12's list offers the creditors' group (Mehta paid 4000 in advance, on account).
