@@ -34,6 +34,17 @@ namespace DevExpress.XtraEditors
         /// <summary>The index of the selected row (SelectedIndex).</summary>
         public int ItemIndex { get { return SelectedIndex; } set { SelectedIndex = value; } }
 
+        /// <summary>
+        /// The list drops down only in a box that has the focus: Mono draws a list opened while
+        /// its form is still loading (binding the list picks its first row, whose change handler
+        /// may open it) over the form until the next click.
+        /// </summary>
+        public new bool DroppedDown
+        {
+            get { return base.DroppedDown; }
+            set { if (!value || ContainsFocus) base.DroppedDown = value; }
+        }
+
         /// <summary>Enter moves the focus to the next control.</summary>
         public bool EnterMoveNextControl { get; set; }
 

@@ -1,5 +1,6 @@
 // Stand-in for DevExpress.XtraBars.Ribbon.RibbonControl (DevExpress.XtraBars.Ribbon): a TabControl
-// docked at the top, one tab per RibbonPage; the page's groups show buttons for their items.
+// docked at the top, one tab per RibbonPage; the page's groups show buttons for their items, and
+// the Close that VisibleButtons names is a button closing the ribbon's form.
 using System.Collections.Generic;
 using System.ComponentModel;
 using System.Windows.Forms;
@@ -26,7 +27,15 @@ namespace DevExpress.XtraBars.Ribbon
         public DevExpress.Utils.DefaultBoolean ShowExpandCollapseButton { get; set; }
         public ShowPageHeadersMode ShowPageHeadersMode { get; set; }
         public bool ShowToolbarCustomizeItem { get; set; } = true;
-        public RibbonControlButtons VisibleButtons { get; set; }
+        private RibbonControlButtons visibleButtons;
+        private Button closeButton;
+
+        /// <summary>The ribbon's own buttons (at its top right); of them only Close is shown, and it closes the ribbon's form.</summary>
+        public RibbonControlButtons VisibleButtons
+        {
+            get { return visibleButtons; }
+            set { visibleButtons = value; ShowCloseButton(); }
+        }
         /// <summary>The quick access toolbar (its links are only stored).</summary>
         public RibbonQuickAccessToolbar Toolbar { get; } = new RibbonQuickAccessToolbar();
 
@@ -49,6 +58,24 @@ namespace DevExpress.XtraBars.Ribbon
             base.OnParentChanged(e);
             var form = Parent as Form;
             if (form != null) form.Shown += (s, a) => { for (int i = form.Controls.Count; i > 0; i--) form.Controls[form.Controls.Count - 1].BringToFront(); };
+            ShowCloseButton();
+        }
+
+        /// <summary>
+        /// The Close button, laid over the right end of the ribbon's page headers (a tab control
+        /// holds only its pages), once the ribbon has a parent and VisibleButtons names Close.
+        /// </summary>
+        private void ShowCloseButton()
+        {
+            if (closeButton != null || Parent == null || (visibleButtons & RibbonControlButtons.Close) == 0) return;
+            closeButton = new Button { Text = "Close", AutoSize = true };
+            closeButton.Click += delegate { FindForm()?.Close(); };
+            System.EventHandler place = delegate { closeButton.Location = new System.Drawing.Point(Right - closeButton.Width - 2, Top); };
+            LocationChanged += place;
+            SizeChanged += place;
+            Parent.Controls.Add(closeButton);
+            closeButton.BringToFront();
+            place(this, System.EventArgs.Empty);
         }
     }
 }
