@@ -405,44 +405,11 @@ Partial Public Class frmPOS
 
     End Function
     ''' <summary>
-    ''' Builds the invoice number from the suffix, a five-digit counter, then the prefix, in
-    ''' that order. A Frozen flag of "0" leaves the number blank and the counter untouched.
+    ''' A new bill takes the next number of its voucher type on the bill's date (004 NumberingVoucher,
+    ''' as the other voucher windows); an opened bill keeps its own.
     ''' </summary>
     Private Sub DisplayNewVoucherNumber()
-
-        If VoucherPrefix_Local(eVoucherPrefixInfo.Frozen) = "0" Then
-
-            txtInvoiceNo.Text = ""
-
-        Else
-
-            txtInvoiceNo.Text = VoucherPrefix_Local(eVoucherPrefixInfo.Suffix)
-
-            If VoucherPrefix_Local(eVoucherPrefixInfo.CurrentNumber) Is Nothing Then
-
-                ' With no stored counter, numbering starts at 00001 and that value is written
-                ' back.
-                txtInvoiceNo.Text += String.Format("{0:00000}", 1)
-                VoucherPrefix_Local(eVoucherPrefixInfo.CurrentNumber) = String.Format("{0:00000}", 1)
-
-            Else
-
-                ' Each call advances the stored counter by one, so every call uses up a
-                ' number. For example, a stored "00041" becomes "00042", and {0:00000} pads to
-                ' five digits. Values above 99999 print with more digits.
-                txtInvoiceNo.Text += String.Format("{0:00000}", CInt(VoucherPrefix_Local(eVoucherPrefixInfo.CurrentNumber)) + 1)
-                VoucherPrefix_Local(eVoucherPrefixInfo.CurrentNumber) = String.Format("{0:00000}", CInt(VoucherPrefix_Local(eVoucherPrefixInfo.CurrentNumber)) + 1)
-                If Decimal.Parse(txtInvoiceNo.Text) <> Decimal.Parse(VoucherPrefix_Local(eVoucherPrefixInfo.CurrentNumber)) Then
-                    txtInvoiceNo.Text = VoucherPrefix_Local(eVoucherPrefixInfo.Suffix) & VoucherPrefix_Local(eVoucherPrefixInfo.CurrentNumber)
-                End If
-
-            End If
-
-            ' The prefix is appended after the counter, not before it.
-            txtInvoiceNo.Text += VoucherPrefix_Local(eVoucherPrefixInfo.Prefix)
-
-        End If
-
+        If Not IsInEditMode Then txtInvoiceNo.Text = GetNewVoucherNumber(VoucherDate, VoucherTypeID)
     End Sub
     Private Sub EmptyFill(Optional ByVal mType As String = "")
 
@@ -733,7 +700,7 @@ Partial Public Class frmPOS
         If Not grd.SaveGrid() Then Exit Sub
         Dim salesLedger As DataRow() = dtLedgerName.Select("ParentID = " & CInt(LedgerGroupType.Sales_Accounts))
         If salesLedger.Length = 0 OrElse mItems.Count = 0 Then
-            ShowErrorMsgBox(If(mItems.Count = 0, BELMEVEL.ErrorCases.NoInventoryAllocation.ToString(), "No ledger under Sales Accounts."))
+            ShowErrorMsgBox(frmVoucher.ErrorText(If(mItems.Count = 0, BELMEVEL.ErrorCases.NoInventoryAllocation.ToString(), "No ledger under Sales Accounts.")))
             Exit Sub
         End If
         With voucher
@@ -767,9 +734,14 @@ Partial Public Class frmPOS
             voucher.Save()
         Catch ex As ApplicationException
             voucher.AccountingAllocations.RemoveAt(0)
-            ShowErrorMsgBox(ex.Message)
+            ShowErrorMsgBox(frmVoucher.ErrorText(ex.Message))
             Exit Sub
         End Try
+        If Not IsInEditMode Then
+            Using numbering As New Global.BELMEVEL.NumberingVoucher()
+                numbering.ReNumberVoucherWhenVoucherInsert(voucher.ID)
+            End Using
+        End If
         OnMasterSave(New BELMEVEL.MasterSaveEventArgs With {.VouchersID = voucher.ID, .Success = True})
         LoadVoucher(0)
     End Sub
@@ -1041,8 +1013,8 @@ Partial Public Class frmPOS
     End Sub
 
     ''' <summary>
-    ''' Each successful date validation also calls DisplayNewVoucherNumber, which advances the
-    ''' counter.
+    ''' Each successful date validation also calls DisplayNewVoucherNumber, so a new bill's number
+    ''' follows its date.
     ''' </summary>
     Private Sub dtp_VoucherDate_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtp_VoucherDate.Validated
         Dim allLedgerRows = grd1.GetRows(1)

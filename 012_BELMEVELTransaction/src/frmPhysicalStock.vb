@@ -747,7 +747,7 @@ Public Class frmPhysicalStock
             OnMasterSave(New MasterSaveEventArgs With {.VouchersID = PhysicalStock.ID, .Success = True})
             LoadVoucher(0)
         Catch ex As ApplicationException
-            ShowErrorMsgBox(ex.Message)
+            ShowErrorMsgBox(frmVoucher.ErrorText(ex.Message))
         Finally
             bWhileSaving = False
         End Try

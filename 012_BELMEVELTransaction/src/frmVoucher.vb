@@ -996,7 +996,7 @@ Public Class frmVoucher
         Next
         DTP_VoucherDate.Value = v.VoucherDate
         txtVoucherNo.Text = v.VoucherNumber
-        txt_ReferenceNo.Text = v.Reference
+        txt_ReferenceNo.Text = If(v.Reference, String.Empty)
         txt_Narration.Text = v.Narration
         If String.IsNullOrEmpty(v.Guid) OrElse IsDummyAddMode Then v.Guid = System.Guid.NewGuid().ToString()
         If IsDummyAddMode Then
