@@ -528,7 +528,7 @@ Public Class frmAdditionalCostOfPurchase
         Try
             voucher.Save()
         Catch ex As ApplicationException
-            ShowErrorMsgBox(ex.Message)
+            ShowErrorMsgBox(frmVoucher.ErrorText(ex.Message))
             Return False
         End Try
         Using numbering As New Global.BELMEVEL.NumberingVoucher()

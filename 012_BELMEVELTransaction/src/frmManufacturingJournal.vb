@@ -485,7 +485,7 @@ Partial Public Class frmManufacturingJournal
         Try
             MfgJournal.Save()
         Catch ex As ApplicationException
-            ShowErrorMsgBox(ex.Message)
+            ShowErrorMsgBox(frmVoucher.ErrorText(ex.Message))
             Exit Sub
         End Try
         If Not IsInEditMode Then

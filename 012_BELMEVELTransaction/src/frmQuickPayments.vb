@@ -312,7 +312,7 @@ Imports DRADEREL
         Try
             voucher.Save()
         Catch ex As ApplicationException
-            ShowErrorMsgBox(ex.Message)
+            ShowErrorMsgBox(frmVoucher.ErrorText(ex.Message))
             Exit Sub
         End Try
         Using numbering As New Global.BELMEVEL.NumberingVoucher()

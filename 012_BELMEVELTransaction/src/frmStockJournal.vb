@@ -713,7 +713,7 @@ Partial Public Class frmStockJournal
             OnMasterSave(New BELMEVEL.MasterSaveEventArgs With {.VouchersID = StockJournal.ID, .Success = True})
             LoadVoucher(0)
         Catch ex As ApplicationException
-            ShowErrorMsgBox(ex.Message)
+            ShowErrorMsgBox(frmVoucher.ErrorText(ex.Message))
         End Try
         bWhileSaving = False
 
