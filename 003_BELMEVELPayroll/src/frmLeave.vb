@@ -24,14 +24,23 @@ Friend Class frmLeave : Inherits MasterBaseNew : Implements IDataEntry, IWindowI
     End Sub
 
     ''' <summary>
-    ''' ID 0 is the same blank-record value that EmptyFill uses. The form's controls are not touched
-    ''' here.
+    ''' ID 0 is the same blank-record value that EmptyFill uses. The fields go back to how the screen
+    ''' opens (no name, 0s, nothing ticked) for the new leave type.
     ''' </summary>
     Public Sub CreateNew() Implements BELMEVEL.IDataEntry.CreateNew
         Dim i As ILeave = TCModel.CreateClass(GetType(ILeave))
         i.ID = 0
         MyBase.CreateNew()
         cmbUnderView.SelectedIndex = -1
+        Me.TxtLeaveName.Text = ""
+        Me.TxtMin.Text = "0"
+        Me.TxtMax.Text = "0"
+        Me.ChkCf.Checked = False
+        Me.TxtMaxCF.Text = "0"
+        Me.ChkEncash.Checked = False
+        Me.TxtMaxEncash.Text = "0"
+        Me.ChkHalfDay.Checked = False
+        Me.TxtAddRate.Text = "0"
     End Sub
 
     Public Sub DeleteEntry() Implements BELMEVEL.IDataEntry.DeleteEntry

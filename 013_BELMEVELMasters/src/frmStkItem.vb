@@ -585,6 +585,7 @@ Partial Public Class frmStkItem
 
 #Region " txtQuantity_Validating "
     Private Sub txtQuantity_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtQuantity.Validating
+        txtRateValue.Text = CStr(CDec(Val(txtQuantity.Text)) * CDec(Val(txtOpRate.Text)))
 	End Sub
 #End Region
 

@@ -849,10 +849,17 @@ Partial Public Class frmTestLedger
                 Return False
             End If
         End If
-        ledger.Name = txtName.Text
         ' The group is the one whose name the Under box shows (typed, or picked after typing), or the first one a typed name begins.
         If cmbGroups.Text <> "" Then cmbGroups.SelectedIndex = If(cmbGroups.FindStringExact(cmbGroups.Text) >= 0, cmbGroups.FindStringExact(cmbGroups.Text), cmbGroups.FindString(cmbGroups.Text))
-        If cmbGroups.SelectedValue IsNot Nothing Then ledger.ParentID = CInt(cmbGroups.SelectedValue)
+        ' A ledger is saved under a group: an Under box that names none refuses the save.
+        If cmbGroups.Text = "" OrElse cmbGroups.SelectedValue Is Nothing Then
+            If cmbGroups.Text = "" Then ShowRequiredFieldErrorBalloon(cmbGroups) Else ShowInvalidInputErrorBalloon(cmbGroups)
+            cmbGroups.Focus()
+            Return False
+        End If
+        ClearError(cmbGroups)
+        ledger.Name = txtName.Text
+        ledger.ParentID = CInt(cmbGroups.SelectedValue)
         ledger.OpBalance = CDec(Val(txtOpBal.Text))
         ledger.Credit = cmbDrCr.Text = "Cr"
         ledger.CreditLimit = CDec(Val(txtCreditLimit.Text))
@@ -1729,9 +1736,13 @@ Partial Public Class frmTestLedger
         FillAddressDetails(cboStatementAddress)
     End Sub
 
-    ''' <summary>Lists the ledger's addresses (their names) in an address box, the first one shown.</summary>
+    ''' <summary>
+    ''' Lists the ledger's addresses (their names) in an address box, the first one shown. A new ledger
+    ''' (ID 0, not saved) has none: LedgerID 0 holds the addresses of no ledger (the address book's).
+    ''' </summary>
     Private Sub FillAddressDetails(ByVal cbo As BELMEVEL.UI.Controls.AutoCompleteCombo)
         cbo.Items.Clear()
+        If RDo.Ledger.ID = 0 Then Return
         For Each r As DataRow In New DBMisc().GetDataTableSQL("SELECT AddressName FROM LedgerAddressDetail WHERE LedgerID = @p0 ORDER BY LedgerAddressDetailID", RDo.Ledger.ID).Rows
             cbo.Items.Add(CStr(If(IsDBNull(r("AddressName")), "", r("AddressName"))))
         Next

@@ -8,6 +8,7 @@ Partial Public Class LedgerScreenTests
         Dim press As MethodInfo = ledger.GetType().GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance)
         press.Invoke(ledger, New Object() {New Message, Keys.Alt Or Keys.C})
         Find(ledger, "txtName").Text = name
+        CType(Find(ledger, "cmbGroups"), ComboBox).SelectedIndex = 0
         press.Invoke(ledger, New Object() {New Message, Keys.Control Or Keys.A})
         Return CInt(db.Query("HomeCo", "SELECT ID FROM LEDGER WHERE Name = '" & name & "'").Rows(0)(0))
     End Function

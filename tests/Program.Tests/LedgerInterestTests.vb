@@ -11,6 +11,7 @@ Partial Public Class LedgerScreenTests
                            Dim press As MethodInfo = ledger.GetType().GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance)
                            press.Invoke(ledger, New Object() {New Message, Keys.Alt Or Keys.C})
                            Find(ledger, "txtName").Text = "Rao Finance"
+                           CType(Find(ledger, "cmbGroups"), ComboBox).SelectedIndex = 0
                            CType(field(ledger, "chkActiveIntCalc"), CheckBox).Checked = True
                            field(ledger, "txtPercentCalc").Text = "18"
                            CType(field(ledger, "cmbCalcMethod"), ComboBox).SelectedValue = CInt(eStyle.Calendar_Month)

@@ -55,7 +55,7 @@ Public Class LedgerScreenTests
 
     <Fact>
     Public Sub LedgerChosenOnTheScreenLoadsAndSavesItsNewName()
-        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Mehta Agencies')")
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Mehta Agencies', 280)")
         Dim id As Integer = CInt(db.Query("HomeCo", "SELECT ID FROM LEDGER WHERE Name = 'Mehta Agencies'").Rows(0)(0))
         OnLedgerScreen(Sub(ledger)
                            Dim under As ComboBox = CType(Find(ledger, "cmbUnderView"), ComboBox)

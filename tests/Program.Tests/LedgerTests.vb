@@ -23,6 +23,7 @@ Public Class LedgerTests
 
             Press(ledger, Keys.Alt Or Keys.C)
             ledger.Controls.Find("txtName", True).Single(Function(c) c.Visible).Text = "Kiran Traders"
+            CType(ledger.Controls.Find("cmbGroups", True).Single(), ComboBox).SelectedIndex = 0
             Press(ledger, Keys.Control Or Keys.A)
             Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM LEDGER WHERE Name = 'Kiran Traders'").Rows.Count)
 

@@ -163,6 +163,7 @@ Public Class MasterDataToolsTests
         OnScreen(WID.Masters.Accounts.Ledger, Sub(f)
                                                   Press(f, Keys.Alt Or Keys.C)
                                                   Find(f, "txtName").Text = "Udf Ledger"
+                                                  CType(Find(f, "cmbGroups"), ComboBox).SelectedIndex = 0
                                                   Press(f, Keys.Control Or Keys.A)
                                                   Answering(New Queue(Of String)({"Credit Officer"}), Sub() CType(Field(f, "cmdCreateUDFField"), Button).PerformClick())
                                                   Answering(New Queue(Of String)({"M. Rao"}), Sub() CType(Field(f, "cmdEnterUDFData"), Button).PerformClick())

@@ -66,7 +66,7 @@ Public Class MasterRecordsTests
 
     <Fact>
     Public Sub LedgerScreenCreatesAltersDeletesAndRefusesAnEmptyName()
-        CreateAlterDeleteRefuse(WID.Masters.Accounts.Ledger, "txtName", "LEDGER", "ID")
+        CreateAlterDeleteRefuse(WID.Masters.Accounts.Ledger, "txtName", "LEDGER", "ID", fill:=Sub(f) CType(Field(f, "cmbGroups"), ComboBox).SelectedIndex = 0)
     End Sub
 
     <Fact>
@@ -220,6 +220,7 @@ Public Class MasterRecordsTests
                  Sub(f)
                      PressYes(f, Keys.Alt Or Keys.C)
                      CType(Field(f, "txtName"), Control).Text = "Kiran Stores"
+                     CType(Field(f, "cmbGroups"), ComboBox).SelectedIndex = 0
                      CType(Field(f, "txtOpBal"), Control).Text = "2500"
                      CType(Field(f, "cmbDrCr"), ComboBox).SelectedIndex = 1
                      CType(Field(f, "txtCreditLimit"), Control).Text = "40000"

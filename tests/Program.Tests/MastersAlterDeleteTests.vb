@@ -11,7 +11,7 @@ Public Class MastersAlterDeleteTests
 
     <Fact>
     Public Sub LedgerPickedRenamedTwiceThenDeleted()
-        db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Rao Brothers')")
+        db.Execute("HomeCo", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Rao Brothers', 280)")
         Dim id As Integer = CInt(db.Query("HomeCo", "SELECT ID FROM LEDGER WHERE Name = 'Rao Brothers'").Rows(0)(0))
         OnMaster(WID.Masters.Accounts.Ledger,
             Sub(f)
@@ -62,7 +62,7 @@ Public Class MastersAlterDeleteTests
         Dim describe As Action(Of Form) = Sub(f) CType(Field(f, "txtDescription"), Control).Text = "described"
         Dim failed As New List(Of String)
         For Each run As Action In New Action() {
-            Sub() SaveAlterTwiceDelete(WID.Masters.Accounts.Ledger, "txtName", "LEDGER", "ID"),
+            Sub() SaveAlterTwiceDelete(WID.Masters.Accounts.Ledger, "txtName", "LEDGER", "ID", fill:=Sub(f) CType(Field(f, "cmbGroups"), ComboBox).SelectedIndex = 0),
             Sub() SaveAlterTwiceDelete(WID.Masters.Inventory.StockItems, "txtName", "tblStockItem", "ID"),
             Sub() SaveAlterTwiceDelete(WID.Masters.Accounts.Project, "txtName", "Project", "ID"),
             Sub() SaveAlterTwiceDelete(WID.Masters.Statutory.TCSNatureOfGoods, "txtName", "NatureOfGoods", "ID"),

@@ -29,6 +29,7 @@ Public Class RestoreDeletedDataTests
                      Call New BELMEVEL.Masters.MasterFactory().Show(WID.Masters.Accounts.Ledger)
                      Dim ledger As Form = main.MdiChildren.Last(Function(f) f.GetType() Is BELMEVEL.Masters.MasterFactory.GetFormType(WID.Masters.Accounts.Ledger))
                      CType(Field(ledger, "txtName"), Control).Text = "Kept Traders"
+                     CType(Field(ledger, "cmbGroups"), ComboBox).SelectedIndex = 0
                      Answering(Sub(q) q.DialogResult = DialogResult.Yes, Sub() Press(ledger, Keys.Control Or Keys.A))
                      Dim id As Object = named().Rows(0)("ID")
                      Answering(Sub(q) q.DialogResult = DialogResult.Yes, Sub() Press(ledger, Keys.Alt Or Keys.D))

@@ -188,13 +188,22 @@ Public Class AutoCompleteCombo
     End Property
     ''' <summary>
     ''' -1 leaves nothing chosen, as on Windows: on a data-bound list Mono moves back to its first row
-    ''' on the first -1, so it is set a second time.
+    ''' on the first -1, so it is set a second time. Mono raises SelectedIndexChanged for that move, so
+    ''' the list goes to its first row silently before.
     ''' </summary>
     Public Overrides Property SelectedIndex As Integer
         Get
             Return MyBase.SelectedIndex
         End Get
         Set(ByVal value As Integer)
+            If value = -1 AndAlso DataManager IsNot Nothing AndAlso DataManager.Position > 0 Then
+                bSilent = True
+                Try
+                    DataManager.Position = 0
+                Finally
+                    bSilent = False
+                End Try
+            End If
             MyBase.SelectedIndex = value
             If value = -1 AndAlso MyBase.SelectedIndex <> -1 Then MyBase.SelectedIndex = -1
         End Set
