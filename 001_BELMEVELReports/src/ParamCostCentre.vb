@@ -20,11 +20,11 @@ Public Class ParamCostCentre
     Public Property FromJobWorkAnalysis As Boolean Implements IParamCostCentre.FromJobWorkAnalysis
     Public Property CostCentre As String
     Public Property Cost_ID As String
-    Public Property chkCloseBal As Boolean
-    Public Property chkDetailed As Boolean
+    Public Property chkCloseBal As String
+    Public Property chkDetailed As String
     Public Property chkExpandToAllLevel As String
-    Public Property chkNettTrans As Boolean
+    Public Property chkNettTrans As String
     Public Property chkOpenBal As String
-    Public Property chkPercent As Boolean
+    Public Property chkPercent As String
     Public Property chkTrans As String
 End Class

@@ -245,7 +245,7 @@ Public Class frmLedgerInterest
     Public Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
         Me.SetupReportParam("", "") 'Load from XMLFile
         ' By default the first ledger whose interest calculation is on, over this year.
-        If DisplayOptions Is Nothing Then SetParam(New ParamLedgerInterest With {.LedgerName = CStr(New DBMisc().ExecuteQueryReturnField("SELECT MIN(Name) FROM LEDGER WHERE IsInterestOn = 1")), .StartDate = New Date(Today.Year, 1, 1), .EndDate = Today})
+        If DisplayOptions Is Nothing Then SetParam(New ParamLedgerInterest With {.LedgerName = CheckNullString(New DBMisc().ExecuteQueryReturnField("SELECT MIN(Name) FROM LEDGER WHERE IsInterestOn = 1")), .StartDate = New Date(Today.Year, 1, 1), .EndDate = Today})
     End Sub
 
     Public Sub SetParam(ByVal Options As Object) Implements IReportForm.SetParam

@@ -157,7 +157,7 @@ Public Class frmSerialNumberHistory
 
         ' The dialog edits a ParamSerialNumberDetail: it gets the history's item and serial number, which take its choices back on OK.
         Dim history As ParamSerialNumberHistory = CType(Me.Options, ParamSerialNumberHistory)
-        Dim detail As New ParamSerialNumberDetail With {.StockItemID = history.StockItemID, .SerialNumber = history.SerialNumber}
+        Dim detail As New ParamSerialNumberDetail With {.StockItemID = history.StockItemID, .SerialNumber = If(history.SerialNumber, "")}
         Dim customDialog As DlgCRSerialNumberDetails
         customDialog = New DlgCRSerialNumberDetails(detail, Me.GetWindowID)
 

@@ -5,12 +5,13 @@ Imports System.Data.SqlClient
 ''' connection.
 ''' </summary>
 Public Module MySQL
-    ''' <summary>The first column of the first row of sql's result (Nothing without rows). Guess:
+    ''' <summary>The first column of the first row of sql's result (Nothing without rows or for NULL). Guess:
     ''' the last argument asked for a connection kept open; each call opens its own.</summary>
     Public Function Execute_Scalar(ByVal sql As String, ByVal connectionString As String, ByVal keepOpen As Boolean) As Object
         Using cn As New SqlConnection(connectionString), cmd As New SqlCommand(sql, cn)
             cn.Open()
-            Return cmd.ExecuteScalar()
+            Dim value As Object = cmd.ExecuteScalar()
+            Return If(IsDBNull(value), Nothing, value)
         End Using
     End Function
 

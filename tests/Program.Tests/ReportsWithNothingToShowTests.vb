@@ -1,0 +1,37 @@
+Imports BELMEVEL.Reports
+
+''' <summary>Reports opened from the gallery (Alt+R) in a new company with nothing of theirs in its books (EmptyBooksCo): each opens, and F12 opens its options.</summary>
+<Collection("Company")>
+Public Class ReportsWithNothingToShowTests
+    Private Shared created As Boolean
+
+    Public Sub New(ByVal fixture As CompanyDatabaseFixture)
+        If Not created Then fixture.CreateCompanyDatabase("EmptyBooksCo") : created = True
+    End Sub
+
+    ''' <summary>Opens entry of the reports gallery in EmptyBooksCo's main window and hands the main window and the report to check.</summary>
+    Private Shared Sub FromGallery(ByVal entry As String, ByVal check As Action(Of Form, Form))
+        ScreenDriving.WithMain(Sub(main)
+                                   OpenGalleryEntry(Of BELMEVEL.UI.ReportForm)(main, Keys.Alt Or Keys.R, entry)
+                                   check(main, main.ActiveMdiChild)
+                               End Sub, "EmptyBooksCo")
+    End Sub
+
+    <Fact>
+    Public Sub R7CostCentreBreakupF12OpensItsOptionsAndKeepsThem()
+        FromGallery("CostCentreBreakup", Sub(main, report)
+                                             ReportsR24Tests.Customize(main, Sub(dlg) CType(Field(dlg, "chkDetailed"), CheckBox).Checked = True)
+                                             ReportsR24Tests.Customize(main, Sub(dlg) Assert.True(CType(Field(dlg, "chkDetailed"), CheckBox).Checked))
+                                         End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub R4LedgerInterestOpensWithNoLedgerWhenNoneHasInterestOn()
+        FromGallery("LedgerInterest", Sub(main, report) Assert.Equal("Interest: ", report.Text))
+    End Sub
+
+    <Fact>
+    Public Sub R53SerialNumberHistoryF12OpensItsOptionsWithNoSerialNumberInTheBooks()
+        FromGallery("SerialNumberHistory", Sub(main, report) ReportsR24Tests.Customize(main, Sub(dlg) Assert.Equal(-1, CType(Field(dlg, "cboSerialNo"), ComboBox).SelectedIndex)))
+    End Sub
+End Class
