@@ -127,6 +127,8 @@ Partial Class frmAdditionalCostOfPurchase
 		Me.pnlHeader.Controls.Add(Me.chkOptional)
 		Me.pnlHeader.Controls.Add(Me.cboProject)
 		Me.pnlHeader.Controls.Add(Me.lblProject)
+		Me.pnlHeader.Controls.Add(Me.cboAppropriateBy)
+		Me.pnlHeader.Controls.Add(Me.lblAppropriteBy)
 		Me.pnlHeader.Controls.Add(Me.pnlFooter)
 		Me.pnlHeader.Controls.Add(Me.meNarration)
 		Me.pnlHeader.Controls.Add(Me.lblNarration)

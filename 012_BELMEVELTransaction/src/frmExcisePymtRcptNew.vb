@@ -417,7 +417,8 @@ Err_Handler:
         Dim ledgerID As Integer
 
         ' Returns Nothing outside edit mode or with no selection, so callers must check for
-        ' Nothing. Only the ledger ID is set on the returned object.
+        ' Nothing. Only the ledger ID and its balance before this voucher (opening balance and the
+        ' other vouchers' lines up to its date, Dr positive) are set on the returned object.
         If Not Me.IsInEditMode Then Return Nothing
 
         If Me.Cbo_PartyLedgerList.SelectedIndex >= 0 Then
@@ -426,6 +427,7 @@ Err_Handler:
 
             With oAA
                 .AccountingLedgerID = ledgerID
+                .PreviousBalance = CDec(New Global.BELMEVEL.DBMisc().ExecuteQueryReturnField("SELECT ISNULL(SUM(CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END), 0) FROM AccountingAllocationsWithOpening a INNER JOIN VouchersWithOpening v ON v.VouchersID = a.VouchersID WHERE v.IsCancelled = 0 AND a.LedgerID = @p0 AND v.VoucherDate <= @p1 AND a.VouchersID <> @p2", ledgerID, Me.DTP_VoucherDate.Value.Date, Me.VouchersID))
             End With
 
             Return oAA
@@ -544,6 +546,8 @@ Err_Handler:
         Me.ProgressMessage = "Populated grid ( " & Me.FormID & " )"
 
         Me.IsLoadCompleted = True
+        ' The party's balance label, for the voucher shown.
+        Cbo_PartyLedgerList_SelectedIndexChanged(Cbo_PartyLedgerList, EventArgs.Empty)
 
         Me.VoucherTypePreviousNarration()
 
@@ -699,6 +703,8 @@ Err_Handler:
                         Case eCol.Amount
                             grd.Item(i + 1, j).Value = Me.Voucher.AccountingAllocations(i).Amount
                             grd.Item(i + 1, j).CellValueType = 1
+                        Case eCol.ExtraData
+                            grd.Item(i + 1, j).Value = Me.Voucher.AccountingAllocations(i).Narration
                         Case Else
                             grd.Item(i + 1, j).Value = ""
                     End Select

@@ -1982,3 +1982,11 @@ GO
 -- 013 frmBOM: a stock item's components (StockItem.ComponentList): the component item, its godown (0 the main location), quantity.
 CREATE TABLE StockItemComponentList (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, StockItemID int NULL, ItemID int NULL, GodownID int NULL, ActualQty float NULL)
 GO
+-- 012 VoucherCommon's look-ups (Additional Cost of Purchase's Appropriate By and Project lists) and the manufacturing order's
+-- project list: the stock categories as Categories (ID, Symbol the name), a project's ID and name as ProjectID/ProjectName.
+CREATE VIEW Categories AS SELECT ID, Name AS Symbol FROM tblStockCategory
+GO
+ALTER TABLE Project ADD ProjectID AS (ID)
+GO
+ALTER TABLE Project ADD ProjectName AS CAST(Name AS nvarchar(255))
+GO
