@@ -188,8 +188,8 @@ Public Class AutoCompleteCombo
     End Property
     ''' <summary>
     ''' -1 leaves nothing chosen, as on Windows: on a data-bound list Mono moves back to its first row
-    ''' on the first -1, so it is set a second time. Mono raises SelectedIndexChanged for that move, so
-    ''' the list goes to its first row silently before.
+    ''' on a -1 from another row (raising SelectedIndexChanged for it), so the list goes to its first
+    ''' row silently before.
     ''' </summary>
     Public Overrides Property SelectedIndex As Integer
         Get
@@ -205,7 +205,6 @@ Public Class AutoCompleteCombo
                 End Try
             End If
             MyBase.SelectedIndex = value
-            If value = -1 AndAlso MyBase.SelectedIndex <> -1 Then MyBase.SelectedIndex = -1
         End Set
     End Property
     ''' <summary>The key of the name chosen (the selected value as a whole number); none when nothing is chosen.</summary>
