@@ -1,4 +1,4 @@
-''' <summary>The stock item screen's opening balance (013 frmStkItem): the value follows quantity x rate.</summary>
+''' <summary>The stock item screen's opening balance (013 frmStkItem): the value follows quantity x rate when either box is left.</summary>
 Partial Public Class StockItemDialogsTests
 
     <Fact>
@@ -9,9 +9,12 @@ Partial Public Class StockItemDialogsTests
                         CType(Field(item, "txtOpRate"), Control).Text = "80"
                         item.GetType().GetMethod("txtOpRate_Validating", Flags).Invoke(item, New Object() {Nothing, New System.ComponentModel.CancelEventArgs()})
                         Assert.Equal("400", CType(Field(item, "txtRateValue"), Control).Text)
+                        CType(Field(item, "txtQuantity"), Control).Text = "6"
+                        PayrollMoreTests.Raise(CType(Field(item, "txtQuantity"), Control), "OnValidating", New System.ComponentModel.CancelEventArgs())
+                        Assert.Equal("480", CType(Field(item, "txtRateValue"), Control).Text)
                         item.GetType().GetMethod("ProcessCmdKey", Flags).Invoke(item, New Object() {New Message, Keys.Control Or Keys.A})
                         item.Close()
-                        Assert.Equal(400D, CDec(db.Query("HomeCo", "SELECT Openingvalue FROM tblStockItem WHERE Name = 'Brass Rod'").Rows(0)(0)))
+                        Assert.Equal(480D, CDec(db.Query("HomeCo", "SELECT Openingvalue FROM tblStockItem WHERE Name = 'Brass Rod'").Rows(0)(0)))
                     End Sub)
     End Sub
 End Class
