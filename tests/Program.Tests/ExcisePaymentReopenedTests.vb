@@ -16,13 +16,7 @@ Public Class ExcisePaymentReopenedTests
                    "INSERT INTO AccountingAllocations (VouchersID, LedgerID, Amount, DeemedPositive) SELECT v.VouchersID, l.ID, 300, 0 FROM Vouchers v, LEDGER l WHERE v.VoucherNumber = 'P-EXR' AND l.Name = 'Duty Bank R'")
         VoucherJobsTests.WithMain(Sub(main)
                                       main.Show()
-                                      Dim f As Form = OtherVoucherWindowsTests.OpenFromGallery(main, "Excise Payment")
-                                      CType(Field(f, "Cbo_PartyLedgerList"), ComboBox).Text = "Duty Bank R"
-                                      f.Controls.Find("txt_Narration", True).Single().Text = "Duty reopened"
-                                      OtherVoucherWindowsTests.Enter(f, "grd", 1, 1, "Excise Duty R")
-                                      OtherVoucherWindowsTests.Enter(f, "grd", 1, 2, "Dec duty")
-                                      OtherVoucherWindowsTests.Enter(f, "grd", 1, 3, "150")
-                                      VoucherJobsTests.Answering(Sub(d) d.Close(), Sub() CType(f.Controls.Find("btnSave", True).Single(), Button).PerformClick())
+                                      Dim f As Form = ExcisePaymentTypeNameTests.SaveExcisePayment(main, "Duty Bank R", "Duty reopened", "Excise Duty R", "Dec duty", "150")
 
                                       OtherVoucherWindowsTests.DrillDown(main, CInt(db.Query("HomeCo", "SELECT VouchersID FROM Vouchers WHERE Narration = 'Duty reopened'").Rows(0)(0)))
                                       Dim reopened As Form = main.MdiChildren.Last(Function(w) TypeOf w Is BELMEVEL.Transaction.frmExcisePymtRcptNew AndAlso w IsNot f)
