@@ -64,7 +64,11 @@ Public MustInherit Class BaseChildView : Inherits BaseView : Implements IBaseChi
 		Return False
 	End Function
 
+	''' <summary>Saves the records this view has made (ChildList) under the owner parentID.</summary>
 	Public Sub Update(ByVal parentID As Integer) Implements IBaseChildView.Update
+		For Each child As IBaseChildEntity In ChildList
+			child.Save(parentID)
+		Next
 	End Sub
 
 	Public Overridable Sub Delete() Implements IBaseChildView.Delete

@@ -874,6 +874,9 @@ Partial Public Class frmTestLedger
         ledger.DepreciationRate = CDec(Val(txtDepreciation.Text))
         ledger.IsInterestOn = chkActiveIntCalc.Checked
         ledger.Save()
+        ' The addresses added on this screen while the ledger was new (LedgerID 0) become the ledger's.
+        ledger.AddressDetails.Update(ledger.ID)
+        FillAddressDetails()
         ' The interest settings: the ledger's interest rule holds the rate and the calculation method.
         If chkActiveIntCalc.Checked OrElse ledger.InterestDetails.itsTable.Rows.Count > 0 Then
             Dim rule As LedgerInterestDetail
@@ -1742,6 +1745,7 @@ Partial Public Class frmTestLedger
     ''' </summary>
     Private Sub FillAddressDetails(ByVal cbo As BELMEVEL.UI.Controls.AutoCompleteCombo)
         cbo.Items.Clear()
+        cbo.Text = ""
         If RDo.Ledger.ID = 0 Then Return
         For Each r As DataRow In New DBMisc().GetDataTableSQL("SELECT AddressName FROM LedgerAddressDetail WHERE LedgerID = @p0 ORDER BY LedgerAddressDetailID", RDo.Ledger.ID).Rows
             cbo.Items.Add(CStr(If(IsDBNull(r("AddressName")), "", r("AddressName"))))
