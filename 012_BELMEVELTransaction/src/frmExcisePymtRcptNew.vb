@@ -310,6 +310,10 @@ Public Class frmExcisePymtRcptNew
     End Sub
 
     Protected Overrides Sub Delete()
+        ' The later vouchers of the type close up their numbers, as the payment window's delete does.
+        Using numbering As New Global.BELMEVEL.NumberingVoucher()
+            numbering.ReNumberVoucherWhenVoucherDeleted(VouchersID)
+        End Using
         Try
             ' The Try has no Catch, so an exception from the procedure propagates and
             ' MyBase.Delete is skipped.
@@ -318,6 +322,8 @@ Public Class frmExcisePymtRcptNew
         End Try
 
         MyBase.Delete()
+        ' The screen goes on to a new voucher.
+        LoadVoucher(0)
     End Sub
 
     Private Sub DisplayNewVoucherNumber()
@@ -659,6 +665,8 @@ Err_Handler:
         End Using
 
         OnMasterSave(New MasterSaveEventArgs(Me.VouchersID, Me.ChequeNumber, Me.ChequeDate, Me.Voucher.VoucherDate, Me.txt_Narration.Text, Me.Voucher.TotalAmount) With {.AccountingAllocationID = iPartyAALID})
+        ' The screen now stands for a new voucher (the next number shown), so a further Save adds one.
+        Me.VouchersID = 0
 
     End Sub
 

@@ -302,10 +302,14 @@ Public Class frmVoucherBase
     ''' <summary>
     ''' Writes the voucher's master row (type, date, narration, amount) in the open transaction,
     ''' keeps its id in VouchersID and links the given allocation to it. False when nothing was written.
+    ''' A saved voucher (VouchersID set) keeps its row and id: the row takes the new values and the lines
+    ''' saved before go (with their debit/credit details), for the screen to write them again.
     ''' </summary>
     Protected Function InsertVoucherMaster(ByVal iVoucherTypeID As Integer, ByVal dVoucherDate As Date, ByVal iAccountingAllocationID As Integer, Optional ByVal iPartyLedgerID As Integer = 0, Optional ByVal sVoucherNo As String = Nothing, Optional ByVal Narration As String = Nothing, Optional ByVal TransactionAmount As Decimal = 0) As Boolean
-        Dim id As Object = ExecuteScalarInTrans("INSERT INTO Vouchers (VoucherTypesID, VoucherDate, VoucherNumber, Narration, Amount) VALUES (@p0, @p1, @p2, @p3, @p4); SELECT SCOPE_IDENTITY()", _
-            iVoucherTypeID, dVoucherDate, sVoucherNo, Narration, TransactionAmount)
+        Dim id As Object = ExecuteScalarInTrans(If(VouchersID > 0, "DELETE FROM VoucherDebitCreditDetails WHERE AccountingAllocationID IN (SELECT AccountingAllocationsID FROM AccountingAllocations WHERE VouchersID = @p5); DELETE FROM AccountingAllocations WHERE VouchersID = @p5; " & _
+            "UPDATE Vouchers SET VoucherTypesID = @p0, VoucherDate = @p1, VoucherNumber = @p2, Narration = @p3, Amount = @p4 WHERE VouchersID = @p5; SELECT VouchersID FROM Vouchers WHERE VouchersID = @p5", _
+            "INSERT INTO Vouchers (VoucherTypesID, VoucherDate, VoucherNumber, Narration, Amount) VALUES (@p0, @p1, @p2, @p3, @p4); SELECT SCOPE_IDENTITY()"), _
+            iVoucherTypeID, dVoucherDate, sVoucherNo, Narration, TransactionAmount, VouchersID)
         If id Is Nothing OrElse IsDBNull(id) Then Return False
         VouchersID = CInt(id)
         ExecuteScalarInTrans("UPDATE AccountingAllocations SET VouchersID = @p0 WHERE AccountingAllocationsID = @p1", VouchersID, iAccountingAllocationID)

@@ -217,11 +217,29 @@ namespace SqlServer
             foreach (string part in SplitGo(text))
             {
                 vars = new Dictionary<string, Variable>(StringComparer.OrdinalIgnoreCase);
-                try { Run(new Parser(part).ParseAll()); }
+                try
+                {
+                    var stmts = new Parser(part).ParseAll();
+                    // A batch that starts with a procedure's name runs it (EXEC may be left out there)
+                    if (stmts.Count > 0 && IsProcName(stmts[0])) stmts[0].Tokens.Insert(0, Translator.Raw("EXEC"));
+                    Run(stmts);
+                }
                 catch (ReturnSignal) { }
                 catch (Exception ex) { Error(ex); failed = true; }
             }
             w.Done(0xFD, failed || statementFailed ? TdsWriter.DoneError : 0, 0, 0);
+        }
+
+        bool IsProcName(Stmt s)
+        {
+            var t = s.Tokens;
+            if (s.Kind != "simple" || t.Count == 0 || (t[0].Kind != TokKind.Word && t[0].Kind != TokKind.Quoted)) return false;
+            int n = 0; while (n + 2 < t.Count && t[n + 1].IsOp(".")) n += 2;
+            using (var c = conn.CreateCommand())
+            {
+                c.CommandText = "SELECT COUNT(*) FROM __procs WHERE name = @n AND kind = 'P'"; c.Parameters.AddWithValue("@n", t[n].Text.Trim('[', ']'));
+                return Convert.ToInt64(c.ExecuteScalar()) > 0;
+            }
         }
 
         static IEnumerable<string> SplitGo(string text)

@@ -1990,3 +1990,14 @@ ALTER TABLE Project ADD ProjectID AS (ID)
 GO
 ALTER TABLE Project ADD ProjectName AS CAST(Name AS nvarchar(255))
 GO
+-- 012 frmExcisePymtRcptNew.Delete: an excise payment goes with its lines (AccountingAllocations and the
+-- VoucherDebitCreditDetails rows of its later lines).
+CREATE PROCEDURE spDeleteExcisePyt
+    @VouchersID int
+AS
+BEGIN
+    DELETE FROM VoucherDebitCreditDetails WHERE AccountingAllocationID IN (SELECT AccountingAllocationsID FROM AccountingAllocations WHERE VouchersID = @VouchersID)
+    DELETE FROM AccountingAllocations WHERE VouchersID = @VouchersID
+    DELETE FROM Vouchers WHERE VouchersID = @VouchersID
+END
+GO
