@@ -41,7 +41,7 @@
         Me.grdGT.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.grdGT.Location = New System.Drawing.Point(0, 476)
         Me.grdGT.Name = "grdGT"
-        Me.grdGT.Size = New System.Drawing.Size(700, 24)
+        Me.grdGT.Size = New System.Drawing.Size(700, 40)
         Me.grdGT.TabIndex = 1
         '
         'frmLedgerInterest

@@ -71,7 +71,7 @@ Public Class frmLedgerInterest
 #Region " User Defined Function "
 
     ''' <summary>
-    ''' The ledger's balance over the period (from the vouchers, debit positive), range by range
+    ''' The ledger's balance over the period (from its opening balance and vouchers, debit positive), range by range
     ''' between the dates of the vouchers that change it, with the interest on each range at the
     ''' ledger's rate and calculation method (its interest rule); the total interest below.
     ''' </summary>
@@ -102,6 +102,8 @@ Public Class frmLedgerInterest
             cTotalInterest += CDec(r(5))
         Next
         grdGT.ColCount = ECOL.Interest
+        grdGT.ColWidth(1) = grd.ColWidth(1)
+        grdGT.ColWidth(ECOL.Date_Range) = grd.ColWidth(ECOL.Date_Range)
         grdGT.RowCount = 1
         grdGT(0, 1).Text = "Total Interest"
         grdGT.Float(0, ECOL.Interest) = cTotalInterest
@@ -119,7 +121,7 @@ Public Class frmLedgerInterest
         Dim rate As Decimal = If(rule.Rows.Count = 0, 0D, CheckNullDecimal(rule.Rows(0)("InterestRate")))
         Dim style As Integer = If(rule.Rows.Count = 0, 0, CInt(CheckNullDecimal(rule.Rows(0)("Style"))))
         Const lines As String = "FROM AccountingAllocations a INNER JOIN Vouchers v ON v.VouchersID = a.VouchersID WHERE v.IsCancelled = 0 AND v.IsOptional = 0 AND a.LedgerID = @p0 "
-        Dim balance As Decimal = CheckNullDecimal(db.ExecuteQueryReturnField("SELECT SUM(CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END) " & lines & "AND v.VoucherDate < @p1", ledgerID, startDate.Date))
+        Dim balance As Decimal = CheckNullDecimal(db.ExecuteQueryReturnField("SELECT SUM(CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END) FROM AccountingAllocationsWithOpening a INNER JOIN VouchersWithOpening v ON v.VouchersID = a.VouchersID WHERE v.IsCancelled = 0 AND v.IsOptional = 0 AND a.LedgerID = @p0 AND v.VoucherDate < @p1", ledgerID, startDate.Date))
         Dim changes As DataTable = db.GetDataTableSQL("SELECT v.VoucherDate, MIN(v.VoucherNumber) AS VoucherNumber, SUM(CASE WHEN a.DeemedPositive = 1 THEN a.Amount ELSE -a.Amount END) AS Amount " & lines &
             "AND v.VoucherDate >= @p1 AND v.VoucherDate <= @p2 GROUP BY v.VoucherDate ORDER BY v.VoucherDate", ledgerID, startDate.Date, endDate.Date)
         Dim ranges As New List(Of Object())

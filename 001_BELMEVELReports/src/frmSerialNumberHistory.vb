@@ -155,9 +155,9 @@ Public Class frmSerialNumberHistory
 
     Private Overloads Sub ShowCustomize(ByVal eTab As eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing) Implements ICustomizable.ShowCustomize
 
-        ' The dialog edits a ParamSerialNumberDetail: it gets the history's item and serial number, which take its choices back on OK.
+        ' The dialog edits a ParamSerialNumberDetail: it gets the history's item, serial number, narration and godown ticks, which take its choices back on OK.
         Dim history As ParamSerialNumberHistory = CType(Me.Options, ParamSerialNumberHistory)
-        Dim detail As New ParamSerialNumberDetail With {.StockItemID = history.StockItemID, .SerialNumber = If(history.SerialNumber, "")}
+        Dim detail As New ParamSerialNumberDetail With {.StockItemID = history.StockItemID, .SerialNumber = If(history.SerialNumber, ""), .ShowNarration = history.ShowNarration, .ShowGodownColumn = history.ShowGodownColumn}
         Dim customDialog As DlgCRSerialNumberDetails
         customDialog = New DlgCRSerialNumberDetails(detail, Me.GetWindowID)
 
@@ -166,6 +166,8 @@ Public Class frmSerialNumberHistory
             customDialog.UpdateReportParameters()
             history.StockItemID = detail.StockItemID
             history.SerialNumber = detail.SerialNumber
+            history.ShowNarration = detail.ShowNarration
+            history.ShowGodownColumn = detail.ShowGodownColumn
             Me.RefreshReport(Me)
         End If
 

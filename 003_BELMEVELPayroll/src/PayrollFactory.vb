@@ -11,6 +11,7 @@ Public Class PayrollFactory
     Public Function GetReport(ByVal which As MasterEnum) As IReport
         Select Case which
             Case MasterEnum.Employee : Return New MasterListReport("Employees", "SELECT e.EmpID, e.EmployeeID AS Code, e.FullName AS Employee, d.Designation, c.Category, e.JoinDate AS [Joining Date], e.PhoneNo AS Phone FROM EmployeeMaster e LEFT JOIN Designation d ON d.DesignationID = e.DesignationID LEFT JOIN Category c ON c.CategoryID = e.CategoryID ORDER BY e.FullName")
+            Case MasterEnum.AttendanceTypes : Return New MasterListReport("Attendance Types", "SELECT Name AS [Attendance Type] FROM PayRoll_AttendanceProductionTypeMaster ORDER BY Name")
             Case MasterEnum.Category : Return New MasterListReport("Categories", "SELECT Category FROM Category ORDER BY Category")
             Case MasterEnum.Department : Return New MasterListReport("Departments", "SELECT Department FROM Department ORDER BY Department")
             Case MasterEnum.Designation : Return New MasterListReport("Designations", "SELECT Designation FROM Designation ORDER BY Designation")

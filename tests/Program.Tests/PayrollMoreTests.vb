@@ -55,15 +55,27 @@ Public Class PayrollMoreTests
         Dim employees As DataTable = Nothing, leaves As DataTable = Nothing
         PayrollGalleryTests.InMain(Sub(main)
                                        Dim f As Form = OpenFromGallery(main, "Master Lists")
-                                       Dim grid As DevExpress.XtraGrid.GridControl = CType(Field(f, "grd"), DevExpress.XtraGrid.GridControl)
-                                       employees = CType(grid.DataSource, DataSet).Tables(0)
-                                       Dim link As LinkLabel = CType(Field(f, "NavBarControl1"), Control).Controls.OfType(Of LinkLabel)().First(Function(l) l.Text = "Leave Types")
-                                       Raise(link, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(link.Links(0)))
-                                       leaves = CType(grid.DataSource, DataSet).Tables(0)
+                                       employees = CType(CType(Field(f, "grd"), DevExpress.XtraGrid.GridControl).DataSource, DataSet).Tables(0)
+                                       leaves = ShowList(f, "Leave Types")
                                        Assert.Equal("Leave Types", CType(Field(f, "lblTitle"), Control).Text)
                                    End Sub)
         Assert.Equal(1, employees.Select("Employee = 'Meera Iyer' AND Code = 'M-1'").Length)
         Assert.Equal(7D, CDec(leaves.Select("Leave = 'Sick Leave'")(0)("Maximum")))
+    End Sub
+
+    ''' <summary>Clicks the link caption of the Master Lists window f and returns the list it shows.</summary>
+    Private Shared Function ShowList(ByVal f As Form, ByVal caption As String) As DataTable
+        Dim link As LinkLabel = CType(Field(f, "NavBarControl1"), Control).Controls.OfType(Of LinkLabel)().First(Function(l) l.Text = caption)
+        Raise(link, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(link.Links(0)))
+        Return CType(CType(Field(f, "grd"), DevExpress.XtraGrid.GridControl).DataSource, DataSet).Tables(0)
+    End Function
+
+    <Fact>
+    Public Sub TheMasterListsShowTheAttendanceTypes()
+        db.Execute("HomeCo", "INSERT INTO PayRoll_AttendanceProductionTypeMaster (Name) VALUES ('Present')")
+        Dim types As DataTable = Nothing
+        PayrollGalleryTests.InMain(Sub(main) types = ShowList(OpenFromGallery(main, "Master Lists"), "Attendance Types"))
+        Assert.Equal(1, types.Select("[Attendance Type] = 'Present'").Length)
     End Sub
 
     <Fact>

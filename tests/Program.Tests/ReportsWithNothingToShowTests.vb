@@ -31,7 +31,15 @@ Public Class ReportsWithNothingToShowTests
     End Sub
 
     <Fact>
-    Public Sub R53SerialNumberHistoryF12OpensItsOptionsWithNoSerialNumberInTheBooks()
-        FromGallery("SerialNumberHistory", Sub(main, report) ReportsR24Tests.Customize(main, Sub(dlg) Assert.Equal(-1, CType(Field(dlg, "cboSerialNo"), ComboBox).SelectedIndex)))
+    Public Sub R53SerialNumberHistoryF12OpensItsOptionsWithNoSerialNumberInTheBooksAndKeepsItsTicks()
+        Dim tick As Func(Of Form, String, CheckBox) = Function(dlg, name) CType(Field(dlg, name), CheckBox)
+        FromGallery("SerialNumberHistory", Sub(main, report)
+                                               ReportsR24Tests.Customize(main, Sub(dlg)
+                                                                                   Assert.Equal(-1, CType(Field(dlg, "cboSerialNo"), ComboBox).SelectedIndex)
+                                                                                   tick(dlg, "CheckBox1").Checked = True
+                                                                                   tick(dlg, "CheckBox2").Checked = True
+                                                                               End Sub)
+                                               ReportsR24Tests.Customize(main, Sub(dlg) Assert.Equal({True, True}, {tick(dlg, "CheckBox1").Checked, tick(dlg, "CheckBox2").Checked}))
+                                           End Sub)
     End Sub
 End Class

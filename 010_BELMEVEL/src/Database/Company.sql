@@ -1418,7 +1418,7 @@ CREATE TABLE Tasks (TaskName nvarchar(255) NOT NULL PRIMARY KEY, ID int NULL, Ty
 GO
 CREATE TABLE Triggers (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, TaskName nvarchar(255) NOT NULL, Type int NULL, Enabled bit NULL, StartTime datetime NULL, LastTimeShown datetime NULL, BeginDate datetime NULL, EndDate datetime NULL, [Count] int NULL, Days int NULL, DaysInterval int NULL, DaysOfTheWeek int NULL, Flags int NULL, Months int NULL, RandomSecondsInterval int NULL, SecondsDuration float NULL, SecondsInterval float NULL, WeeksInterval int NULL, WhichWeek int NULL)
 GO
--- w18 (003 payroll): the payroll masters (employees and their class history, categories, departments,
+-- w18 (003 payroll): the payroll masters (employees and their class history, attendance types, categories, departments,
 -- grades, locations, weekly offs, leave and loan types), allowance/deduction heads with their formulas
 -- and slabs, employee loans with their repayments, daily attendance (D_Attendance_Daily, written by
 -- the procedures of 003 Attendance), the payroll settings and periods, and the payroll gallery's
@@ -1432,6 +1432,8 @@ GO
 CREATE TABLE EmpCodeChange (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, EmpID int NULL, EmpCode nvarchar(50) NULL, CompID int NULL)
 GO
 CREATE TABLE SittingArrangement (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, EmployeeID nvarchar(50) NULL, [Date] datetime NULL, IsPresent bit NULL, IsHalfDay bit NULL)
+GO
+CREATE TABLE PayRoll_AttendanceProductionTypeMaster (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(254) NULL)
 GO
 CREATE TABLE Category (CategoryID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Category nvarchar(100) NULL)
 GO
@@ -1957,7 +1959,7 @@ WHERE v.EntityType = 'POSInvoice' AND a.DeemedPositive = 1 AND v.IsCancelled = 0
 GO
 -- i26: the ledgers' opening balances (typed on the ledger screen: LEDGER.OpeningBalance, BalanceType 1 = Cr) as one line per ledger
 -- on a voucher of its own (VouchersID = -the ledger's ID) dated before the books begin, beside the vouchers' lines; read by 001's
--- trial balance, balance sheet, ratio analysis, fund flow (and monthly fund flow), receipts & payments and ledger monthly summary.
+-- trial balance, balance sheet, ratio analysis, fund flow (and monthly fund flow), receipts & payments, ledger monthly summary and ledger interest.
 CREATE VIEW AccountingAllocationsWithOpening AS SELECT VouchersID, LedgerID, Amount, DeemedPositive FROM AccountingAllocations
 UNION ALL SELECT -ID, ID, OpeningBalance, CASE WHEN BalanceType = 1 THEN 0 ELSE 1 END FROM LEDGER WHERE OpeningBalance <> 0
 GO
