@@ -43,7 +43,7 @@ Public NotInheritable Class clsMasters
             id = CInt(newId)
         End If
         ' Its VoucherTypes row (same ID, its kind's abbreviation), read by the Voucher/tmpVchType views and the voucher lists.
-        If db.ExecSQLQuery("UPDATE VoucherTypes SET Name = @p1 WHERE VoucherTypesID = @p0", id, name) = 0 Then
+        If db.ExecSQLQuery("UPDATE VoucherTypes SET Name = @p1, VoucherTypesAbbr = COALESCE((SELECT MIN(t.VoucherTypesAbbr) FROM VoucherTypes t JOIN VoucherType k ON k.VoucherType_Id = t.VoucherTypesID WHERE k.TypeOfVoucher = @p2 AND t.VoucherTypesID <> @p0), VoucherTypesAbbr) WHERE VoucherTypesID = @p0", id, name, entity.TypeOfVoucher) = 0 Then
             db.ExecSQLQuery("SET IDENTITY_INSERT VoucherTypes ON; INSERT INTO VoucherTypes (VoucherTypesID, VoucherTypesAbbr, Name) SELECT @p0, (SELECT MIN(t.VoucherTypesAbbr) FROM VoucherTypes t JOIN VoucherType k ON k.VoucherType_Id = t.VoucherTypesID WHERE k.TypeOfVoucher = @p2), @p1; SET IDENTITY_INSERT VoucherTypes OFF", id, name, entity.TypeOfVoucher)
         End If
         SaveNumbering(db, id, ds)

@@ -79,7 +79,8 @@ Partial Public Class frmBrand
 
     Private Function InternalSave() As Boolean
         Try
-            If Len(Trim(txtBrand.Text)) = 0 Then Throw New ApplicationException(ErrorHandler.CleanString(UI_REQUIREDTYPE))
+            If Len(Trim(txtBrand.Text)) = 0 Then ShowRequiredFieldErrorBalloon(txtBrand) : Return False
+            ClearError(txtBrand)
             If brand Is Nothing Then brand = New Brand
             brand.Name = txtBrand.Text
             brand.Description = txtDescription.Text

@@ -81,6 +81,7 @@ Public Class frmPriceLevels
                     db.ExecSQLQuery("UPDATE PriceList SET Name = @p0 WHERE ID = @p1", name, level("ID"))
                     db.ExecSQLQuery("UPDATE Price_List SET Name = @p0 WHERE Name = @p1", name, level("Name"))
                 End If
+                level("Name") = name
                 Continue For
             End If
             If name = "" OrElse dtPriceLevelList.Select("Name = '" & name.Replace("'", "''") & "'").Length > 0 Then Continue For

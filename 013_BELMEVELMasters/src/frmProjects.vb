@@ -74,9 +74,7 @@ Partial Public Class frmProjects
 
     Public Sub DeleteEntry() Implements IDataEntry.DeleteEntry
 
-        ' Deletion goes ahead only if the user answers Yes to the question built from this
-        ' project's window state.
-        If ApplicationAssistance.AskDeleteQuestion(CurrentEventManager.CurrentState(prj.PrimeWindowID)) = Windows.Forms.DialogResult.Yes Then
+        ' The base screen has asked "Delete this record?" (Alt+D) before this runs.
 
             ' Delete returns False when the project is referenced in transactions. The entry then
             ' stays loaded and only the message is shown.
@@ -87,7 +85,6 @@ Partial Public Class frmProjects
                 txtDescription.Text = ""
                 CreateNew()
             End If
-        End If
     End Sub
 
     Private Sub PrintDirect() Implements IDataEntry.PrintDirect

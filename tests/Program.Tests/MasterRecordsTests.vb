@@ -79,6 +79,23 @@ Public Class MasterRecordsTests
         CreateAlterDeleteRefuse(WID.Masters.Accounts.Project, "txtName", "Project", "ID")
     End Sub
 
+    ''' <summary>Alt+D on a saved project asks once whether to delete it.</summary>
+    <Fact>
+    Public Sub ProjectDeleteAsksOnce()
+        Dim asked As New HashSet(Of Form)
+        OnMaster(WID.Masters.Accounts.Project,
+                 Sub(f)
+                     Field(f, "txtName").Text = "Asked Project"
+                     Press(f, Keys.Control Or Keys.A)
+                     Answering(Sub(q)
+                                   asked.Add(q)
+                                   q.DialogResult = DialogResult.Yes
+                               End Sub, Sub() Press(f, Keys.Alt Or Keys.D))
+                 End Sub)
+        Assert.Equal(1, asked.Count)
+        Assert.Equal(0, db.Query("HomeCo", "SELECT ID FROM Project WHERE Name = 'Asked Project'").Rows.Count)
+    End Sub
+
     <Fact>
     Public Sub StatutoryMastersCreateAlterDeleteAndRefuseAnEmptyName()
         CreateAlterDeleteRefuse(WID.Masters.Statutory.TCSNatureOfGoods, "txtName", "NatureOfGoods", "ID")
@@ -338,5 +355,19 @@ Public Class MasterRecordsTests
             Assert.Equal(1, named("Dealer") + named("Dealer Plus"))
         Next
         Assert.Equal(0, named("Dealer") + named("Dealer Plus"))
+    End Sub
+
+    ''' <summary>A level renamed, and its new name typed again on a new row in the same opening, is stored once.</summary>
+    <Fact>
+    Public Sub PriceLevelRenamedAndTypedAgainIsStoredOnce()
+        db.Execute("HomeCo", "INSERT INTO PriceList (Name) VALUES ('Trade')")
+        OnMaster(WID.Masters.Inventory.PriceLevel,
+                 Sub(f)
+                     Dim g As GridExtensions.DataEntryGrid = CType(Field(f, "grd"), GridExtensions.DataEntryGrid)
+                     g(Enumerable.Range(1, g.RowCount).Single(Function(r) g(r, 1).Text = "Trade"), 1).Text = "Trade B"
+                     g(Enumerable.Range(1, g.RowCount).First(Function(r) g(r, 1).Text = ""), 1).Text = "Trade B"
+                     CType(Field(f, "ButtonOK"), Button).PerformClick()
+                 End Sub)
+        Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM PriceList WHERE Name = 'Trade B'").Rows.Count)
     End Sub
 End Class

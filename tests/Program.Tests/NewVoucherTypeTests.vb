@@ -35,4 +35,19 @@ Public Class NewVoucherTypeTests
                  End Sub)
         Assert.Contains("Site Expenses", listed)
     End Sub
+
+    <Fact>
+    Public Sub TypeWhoseKindIsChangedTakesTheNewKindsAbbreviation()
+        OnMaster(WID.Masters.Accounts.VoucherTypes,
+            Sub(f)
+                Press(f, Keys.Alt Or Keys.C)
+                Field(f, "txtName").Text = "Site Purchase"
+                Dim kinds As ComboBox = CType(Field(f, "cmbType"), ComboBox)
+                kinds.SelectedIndex = kinds.FindStringExact("Journal")
+                Press(f, Keys.Control Or Keys.A)
+                kinds.SelectedIndex = kinds.FindStringExact("Purchase")
+                Press(f, Keys.Control Or Keys.A)
+            End Sub)
+        Assert.Equal("Purc", CStr(db.Query("HomeCo", "SELECT t.VoucherTypesAbbr FROM VoucherTypes t JOIN VoucherType v ON v.VoucherType_Id = t.VoucherTypesID WHERE v.Name = 'Site Purchase'").Rows(0)(0)))
+    End Sub
 End Class

@@ -70,6 +70,17 @@ Public Class SmallMastersTests
         CreateAlterDelete(WID.Masters.Inventory.Brand, "frmBrand", "txtBrand", "tblBrand")
     End Sub
 
+    ''' <summary>An empty brand name is refused with the required-field mark on the name box.</summary>
+    <Fact>
+    Public Sub BrandsEmptyNameIsMarkedRequired()
+        OnMaster(WID.Masters.Inventory.Brand,
+                 Sub(f)
+                     PressYes(f, Keys.Alt Or Keys.C)
+                     PressYes(f, Keys.Control Or Keys.A)
+                     Assert.Equal("This field is required", CType(Field(f, "mErrors"), ErrorProvider).GetError(Box(f, "txtBrand")))
+                 End Sub)
+    End Sub
+
     <Fact>
     Public Sub ManufacturerScreenCreatesAltersAndDeletesAManufacturer()
         CreateAlterDelete(WID.Masters.Inventory.Manufacturer, "frmManufacturer", "txtManufacturer", "tblManufacturer")
