@@ -324,4 +324,20 @@ Public Class OtherVoucherWindowsTests
                      Assert.Equal(New String() {"Limit Buyer: credit limit 1,000.00 exceeded, balance 1,500.00 Dr."}, warnings.ToArray())
                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ADoubleClickOnARowHeaderOfTheVoucherListOpensThatRowsVoucher()
+        db.Execute("HomeCo", "INSERT INTO Vouchers (VoucherTypesID, VoucherDate, EntityType, VoucherNumber, Narration, Amount) VALUES (2, '2027-06-20', 'Receipt', 'R-HD', 'Header row receipt', 25)")
+        WithMain(Sub(main)
+                     Dim list As Form = OpenFromGallery(main, "frmEditVouchers")
+                     Dim grd As DataGridView = CType(list.Controls.Find("grd", True).Single(), DataGridView)
+                     Dim row As Integer = grd.Rows.Cast(Of DataGridViewRow)().Single(Function(r) Convert.ToString(r.Cells("VoucherNumber").Value) = "R-HD").Index
+                     Assert.NotEqual(row, grd.CurrentRow.Index)
+                     grd.FirstDisplayedScrollingRowIndex = row
+                     Dim header As Drawing.Rectangle = grd.GetCellDisplayRectangle(-1, row, False)
+                     PayrollMoreTests.Raise(grd, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, header.X + 5, header.Y + 5, 0))
+                     PayrollMoreTests.Raise(grd, "OnDoubleClick", EventArgs.Empty)
+                     Assert.Equal("Header row receipt", main.MdiChildren.Last(Function(w) w.GetType().Name = "frmVouchers").Controls.Find("txt_Narration", True).Single().Text)
+                 End Sub)
+    End Sub
 End Class

@@ -72,6 +72,14 @@ namespace DevExpress.XtraGrid
             if (mainView != null && updateCount == 0) mainView.SyncWithGrid();
         }
 
+        /// <summary>A click on a row's header focuses that row, as the grid of DevExpress does.</summary>
+        protected override void OnMouseDown(MouseEventArgs e)
+        {
+            base.OnMouseDown(e);
+            HitTestInfo h = HitTest(e.X, e.Y);
+            if (h.Type == DataGridViewHitTestType.RowHeader && e.Button == MouseButtons.Left && mainView is ColumnView) ((ColumnView)mainView).FocusedRowHandle = h.RowIndex;
+        }
+
         protected internal void OnViewRegistered(BaseView view)
         {
             ViewRegistered?.Invoke(this, new ViewOperationEventArgs(view));
