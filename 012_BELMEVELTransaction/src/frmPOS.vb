@@ -935,6 +935,8 @@ Partial Public Class frmPOS
         ' Set before the grids are created, so handlers can tell load-time changes from user
         ' edits.
         isLoading = True
+        ' Prev/Next step through the POS bills only, not the sales invoices of the same voucher type.
+        PrevNextEntityType = GetType(DRADEREL.POSInvoice).Name
 
         ' Initialize grid
         grd = GridExtensions.GridFactory.GetInstance(Me, "POSCash")

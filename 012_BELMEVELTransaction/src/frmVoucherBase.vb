@@ -50,6 +50,8 @@ Public Class frmVoucherBase
     ''' <summary>The voucher's ID in the database; 0 while a new voucher is entered.</summary>
     Public Property VouchersID() As Integer
     Protected VoucherTypeID As Integer
+    ''' <summary>The kind (EntityType) of voucher Prev/Next step through; empty: every voucher of the type.</summary>
+    Protected PrevNextEntityType As String = String.Empty
     ''' <summary>The screen's number (as the window lists know it) and its caption.</summary>
     Protected FormID As Integer
     Protected sFormID As String = String.Empty
@@ -452,8 +454,8 @@ Public Class frmVoucherBase
     ''' <summary>Prev and Next show the voucher of the screen's type saved before or after the one shown (a new one: Prev the last).</summary>
     Private Sub btnPrevNext_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnPrev.Click, btnNext.Click
         Dim id As Object = New Global.BELMEVEL.DBMisc().ExecuteQueryReturnField(If(sender Is btnPrev,
-            "SELECT MAX(VouchersID) FROM Vouchers WHERE VoucherTypesID = @p0 AND (VouchersID < @p1 OR @p1 = 0)",
-            "SELECT MIN(VouchersID) FROM Vouchers WHERE VoucherTypesID = @p0 AND VouchersID > @p1 AND @p1 > 0"), VoucherTypeID, VouchersID)
+            "SELECT MAX(VouchersID) FROM Vouchers WHERE VoucherTypesID = @p0 AND (VouchersID < @p1 OR @p1 = 0) AND (@p2 = '' OR EntityType = @p2)",
+            "SELECT MIN(VouchersID) FROM Vouchers WHERE VoucherTypesID = @p0 AND VouchersID > @p1 AND @p1 > 0 AND (@p2 = '' OR EntityType = @p2)"), VoucherTypeID, VouchersID, PrevNextEntityType)
         If id IsNot Nothing AndAlso Not IsDBNull(id) Then LoadVoucher(CInt(id))
     End Sub
 

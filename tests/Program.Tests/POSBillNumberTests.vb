@@ -41,4 +41,22 @@ Public Class POSBillNumberTests
         Assert.Equal(2, numbers.Length)
         Assert.NotEqual(numbers(0), numbers(1))
     End Sub
+
+    <Fact>
+    Public Sub PrevOnANewBillStepsOverTheSalesInvoiceOfTheSeriesToTheLastBill()
+        db.Execute("HomeCo", "INSERT INTO tblStockItem (Name) VALUES ('Prev Mug')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Prev Sales', 230), ('Prev Drawer', 210), ('Prev Tax', 140)", "INSERT INTO LEDGER (Name) VALUES ('Prev Buyer')", "INSERT INTO tblTender (Name, LedgerID) SELECT 'Prev tender', ID FROM LEDGER WHERE Name = 'Prev Drawer'")
+        ScreenDriving.WithMain(Sub(main)
+                                   SaveBill(db, main, "Prev Mug", "35", "35")
+                                   Dim sale As Form = VoucherEntryTests.OpenVoucher(main, "Sales")
+                                   VoucherEntryTests.Enter(sale, 1, 3, "Prev Buyer")
+                                   VoucherEntryTests.Enter(sale, 1, 8, "70")
+                                   VoucherEntryTests.Enter(sale, 2, 3, "Prev Tax")
+                                   VoucherEntryTests.Enter(sale, 2, 9, "70")
+                                   Press(sale, Keys.Control Or Keys.A)
+                                   sale.Close()
+                                   Dim f As Form = OtherVoucherWindowsTests.OpenFromGallery(main, "POS Invoice")
+                                   CType(f.Controls.Find("btnPrev", True).Single(), Button).PerformClick()
+                                   Assert.Equal({"Prev Mug|35.00"}, OtherVoucherWindowsTests.Rows(f, "POSCash", 1, 3, 6))
+                               End Sub)
+    End Sub
 End Class
