@@ -975,6 +975,7 @@ Partial Public Class frmStkItem
         stockItem.PartNumber = txtPartNo.Text
         stockItem.Description = txtDesc.Text
         stockItem.Remarks = txtRemarks.Text
+        txtQuantity_Validating(txtQuantity, Nothing)
         stockItem.OpeningBalance = CDec(Val(txtQuantity.Text))
         stockItem.OpeningRate = CDec(Val(txtOpRate.Text))
         stockItem.OpeningValue = CDec(Val(txtRateValue.Text))

@@ -1,4 +1,4 @@
-''' <summary>The stock item screen's opening balance (013 frmStkItem): the value follows quantity x rate when either box is left.</summary>
+''' <summary>The stock item screen's opening balance (013 frmStkItem): the value follows quantity x rate when either box is left, and on a save from inside a box.</summary>
 Partial Public Class StockItemDialogsTests
 
     <Fact>
@@ -15,6 +15,18 @@ Partial Public Class StockItemDialogsTests
                         item.GetType().GetMethod("ProcessCmdKey", Flags).Invoke(item, New Object() {New Message, Keys.Control Or Keys.A})
                         item.Close()
                         Assert.Equal(480D, CDec(db.Query("HomeCo", "SELECT Openingvalue FROM tblStockItem WHERE Name = 'Brass Rod'").Rows(0)(0)))
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OpeningValueSavedFromInsideTheBoxesIsQuantityTimesRate()
+        WithNewItem(Sub(item)
+                        CType(Field(item, "txtName"), Control).Text = "Steel Chair"
+                        CType(Field(item, "txtQuantity"), Control).Text = "6"
+                        CType(Field(item, "txtOpRate"), Control).Text = "80"
+                        item.GetType().GetMethod("ProcessCmdKey", Flags).Invoke(item, New Object() {New Message, Keys.Control Or Keys.A})
+                        item.Close()
+                        Assert.Equal(480D, CDec(db.Query("HomeCo", "SELECT Openingvalue FROM tblStockItem WHERE Name = 'Steel Chair'").Rows(0)(0)))
                     End Sub)
     End Sub
 End Class

@@ -1,5 +1,6 @@
 // Stand-in for DevExpress.XtraBars.Bar (DevExpress.XtraBars): a menu bar or toolbar; shown as
 // a MenuStrip holding one entry per link.
+using System.Linq;
 using System.Windows.Forms;
 
 namespace DevExpress.XtraBars
@@ -55,7 +56,7 @@ namespace DevExpress.XtraBars
             {
                 // A bar stays on its own form: Windows Forms would merge an MDI child's menu strip into the
                 // main window's (DevExpress bars do not), and Mono fails reverting that merge.
-                strip = new MenuStrip { Name = BarName, Text = Text, Dock = System.Windows.Forms.DockStyle.Fill, AllowMerge = false };
+                strip = new BarStrip { Name = BarName, Text = Text, Dock = System.Windows.Forms.DockStyle.Fill, AllowMerge = false };
                 if (!BarAppearance.Normal.BackColor.IsEmpty) strip.BackColor = BarAppearance.Normal.BackColor;
                 if (host == Manager.Form) strip.Dock = System.Windows.Forms.DockStyle.Top;
                 host.Controls.Add(strip);
@@ -69,6 +70,19 @@ namespace DevExpress.XtraBars
             {
                 if (DockStyle == BarDockStyle.Left || DockStyle == BarDockStyle.Right) dc.Width = strip.PreferredSize.Width;
                 else dc.Height = visible ? strip.PreferredSize.Height : 0;
+            }
+        }
+
+        /// <summary>
+        /// A bar's strip takes a letter as its entries' mnemonic only with Alt down or while the bar is active
+        /// (Alt pressed alone selects its first entry), as Windows menus do; Mono's strip takes any letter no control takes.
+        /// </summary>
+        private class BarStrip : MenuStrip
+        {
+            protected override bool ProcessMnemonic(char charCode)
+            {
+                if ((ModifierKeys & Keys.Alt) == 0 && !Items.Cast<ToolStripItem>().Any(i => i.Selected)) return false;
+                return base.ProcessMnemonic(charCode);
             }
         }
     }
