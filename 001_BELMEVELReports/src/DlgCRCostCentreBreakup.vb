@@ -29,9 +29,9 @@ Imports BELMEVEL.DesktopSmartListFactory
         EnableDisableTabs()
     End Sub
 
-    Private Sub frmCustomize_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        UpdateControls(DisplayOptions)
+    Private Sub frmCustomize_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FillCostCenter()
+        UpdateControls(DisplayOptions)
 
     End Sub
 

@@ -55,8 +55,8 @@ Partial Class frmCertificates
 		Me.Panel1.Location = New System.Drawing.Point(0, 0)
 		Me.Panel1.TabIndex = 0
 		Me.Panel1.Name = "Panel1"
-		Me.Grd.Size = New System.Drawing.Size(570, 350)
-		Me.Grd.Location = New System.Drawing.Point(8, 9)
+		Me.Grd.Size = New System.Drawing.Size(570, 290)
+		Me.Grd.Location = New System.Drawing.Point(8, 65)
 		Me.Grd.TabIndex = 9
 		Me.Grd.Name = "Grd"
 		Me.txtCertificateNo.AutoSize = False

@@ -241,7 +241,7 @@ End Class
 #End Region
 
 
-    Private DisplayOptions As ParamCertificates          'Form Parameters
+    Private DisplayOptions As New ParamCertificates          'Form Parameters
 
     ''' <summary>
     ''' Grid column numbers. They start at 1 to match lStartCol, and inserting a member shifts every
@@ -356,6 +356,14 @@ End Class
         If Not Cancel Then DisplayOptions.IssueDate = CDate(txtCertificateIssueDate.Text)
 
         eventArgs.Cancel = Cancel
+    End Sub
+
+    ''' <summary>
+    ''' The boxes' checks are for what is typed: closing the window (which validates every box) is
+    ''' not refused by them.
+    ''' </summary>
+    Private Sub frmCertificates_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        e.Cancel = False
     End Sub
 
     Private Sub txtCertificateNo_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles txtCertificateNo.Validating

@@ -254,6 +254,22 @@ Partial Public Class ReportsR1Tests
                      Assert.Equal("Cost Centre Monthly Summary: Shop", report.Text)
                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub R7CostCentreBreakupF12ListsTheCostCentresAndShowsTheOnePicked()
+        AddCostCentres()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("CostCentreBreakup")
+                     Customize(main, Sub(dlg)
+                                         Dim centres As ComboBox = CType(Field(dlg, "CboCostCenter"), ComboBox)
+                                         centres.SelectedIndex = centres.FindStringExact("Shop")
+                                     End Sub)
+                     Assert.Equal({"Shop 1000 20000", "Rent 1000 0", "Sales 0 20000"}, Lines(report, 1, 2, 3))
+                     Dim shown As String = Nothing
+                     Customize(main, Sub(dlg) shown = CType(Field(dlg, "CboCostCenter"), ComboBox).Text)
+                     Assert.Equal("Shop", shown)
+                 End Sub)
+    End Sub
 End Class
 
 ''' <summary>

@@ -34,4 +34,22 @@ Public Class ReportsWithNothingToShowTests
     Public Sub R53SerialNumberHistoryF12OpensItsOptionsWithNoSerialNumberInTheBooks()
         FromGallery("SerialNumberHistory", Sub(main, report) ReportsR24Tests.Customize(main, Sub(dlg) Assert.Equal(-1, CType(Field(dlg, "cboSerialNo"), ComboBox).SelectedIndex)))
     End Sub
+
+    <Fact>
+    Public Sub R41CertificatesBoxesShowBesideTheGridTakeADateAndAltWClosesIt()
+        FromGallery("Certificates", Sub(main, report)
+                                        Dim grid As Control = CType(Field(report, "Grd"), Control)
+                                        Dim issueDate As TextBox = CType(Field(report, "txtCertificateIssueDate"), TextBox)
+                                        Dim number As TextBox = CType(Field(report, "txtCertificateNo"), TextBox)
+                                        Assert.False(grid.Bounds.IntersectsWith(issueDate.Bounds) OrElse grid.Bounds.IntersectsWith(number.Bounds))
+                                        issueDate.Select()
+                                        issueDate.Text = New Date(2026, 12, 15).ToShortDateString()
+                                        number.Select()
+                                        Assert.True(number.Focused)
+                                        ' The certificate number is left empty: Alt+W closes the window all the same.
+                                        Press(main, Keys.Alt Or Keys.W)
+                                        Application.DoEvents()
+                                        Assert.True(report.IsDisposed)
+                                    End Sub)
+    End Sub
 End Class
