@@ -132,7 +132,7 @@ Partial Class frmCertificates
 		Me.txtName.TabStop = True
 		Me.txtName.Visible = True
 		Me._Label1_3.Text = "Designation :"
-		Me._Label1_3.Size = New System.Drawing.Size(96, 13)
+		Me._Label1_3.Size = New System.Drawing.Size(96, 15)
 		Me._Label1_3.Location = New System.Drawing.Point(5, 42)
 		Me._Label1_3.TabIndex = 13
 		Me._Label1_3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -146,7 +146,7 @@ Partial Class frmCertificates
 		Me._Label1_3.BorderStyle = System.Windows.Forms.BorderStyle.None
 		Me._Label1_3.Name = "_Label1_3"
 		Me._Label1_2.Text = "Signing Person :"
-		Me._Label1_2.Size = New System.Drawing.Size(96, 13)
+		Me._Label1_2.Size = New System.Drawing.Size(96, 15)
 		Me._Label1_2.Location = New System.Drawing.Point(51, 21)
 		Me._Label1_2.TabIndex = 12
 		Me._Label1_2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -160,7 +160,7 @@ Partial Class frmCertificates
 		Me._Label1_2.BorderStyle = System.Windows.Forms.BorderStyle.None
 		Me._Label1_2.Name = "_Label1_2"
 		Me._Label1_1.Text = "Certificate Issue Date:"
-		Me._Label1_1.Size = New System.Drawing.Size(144, 13)
+		Me._Label1_1.Size = New System.Drawing.Size(144, 15)
 		Me._Label1_1.Location = New System.Drawing.Point(3, 3)
 		Me._Label1_1.TabIndex = 11
 		Me._Label1_1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -174,8 +174,8 @@ Partial Class frmCertificates
 		Me._Label1_1.BorderStyle = System.Windows.Forms.BorderStyle.None
 		Me._Label1_1.Name = "_Label1_1"
 		Me._Label1_0.Text = "Certificate No :"
-		Me._Label1_0.Size = New System.Drawing.Size(144, 13)
-		Me._Label1_0.Location = New System.Drawing.Point(294, 4)
+		Me._Label1_0.Size = New System.Drawing.Size(104, 15)
+		Me._Label1_0.Location = New System.Drawing.Point(273, 4)
 		Me._Label1_0.TabIndex = 10
 		Me._Label1_0.TextAlign = System.Drawing.ContentAlignment.MiddleRight
 		Me._Label1_0.BackColor = System.Drawing.Color.Yellow
