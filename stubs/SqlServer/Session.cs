@@ -217,23 +217,16 @@ namespace SqlServer
             foreach (string part in SplitGo(text))
             {
                 vars = new Dictionary<string, Variable>(StringComparer.OrdinalIgnoreCase);
-                try
-                {
-                    var stmts = new Parser(part).ParseAll();
-                    // A batch that starts with a procedure's name runs it (EXEC may be left out there)
-                    if (stmts.Count > 0 && IsProcName(stmts[0])) stmts[0].Tokens.Insert(0, Translator.Raw("EXEC"));
-                    Run(stmts);
-                }
+                try { Run(new Parser(part).ParseAll()); }
                 catch (ReturnSignal) { }
                 catch (Exception ex) { Error(ex); failed = true; }
             }
             w.Done(0xFD, failed || statementFailed ? TdsWriter.DoneError : 0, 0, 0);
         }
 
-        bool IsProcName(Stmt s)
+        bool IsProcName(List<Tok> t)
         {
-            var t = s.Tokens;
-            if (s.Kind != "simple" || t.Count == 0 || (t[0].Kind != TokKind.Word && t[0].Kind != TokKind.Quoted)) return false;
+            if (t[0].Kind != TokKind.Word && t[0].Kind != TokKind.Quoted) return false;
             int n = 0; while (n + 2 < t.Count && t[n + 1].IsOp(".")) n += 2;
             using (var c = conn.CreateCommand())
             {
@@ -493,7 +486,10 @@ namespace SqlServer
                 case "INSERT": Query(t, 0xC3); return;
                 case "UPDATE": Query(Schema.UpdateFrom(t), 0xC5); return;
                 case "DELETE": Query(t, 0xC4); return;
-                default: Query(t, 0); return;
+                default:
+                    // A procedure's name with EXEC left out (as a batch may start) runs the procedure
+                    if (IsProcName(t)) { t.Insert(0, Translator.Raw("EXEC")); ExecStatement(t); return; }
+                    Query(t, 0); return;
             }
         }
 
