@@ -29,14 +29,15 @@ namespace Landevel.UI
 		public XpCheckedListBox() 
 			: base()
 		{
-			// UserPaint makes the control paint its client area in OnPaint. The buffering flags
-			// remove flicker, and ResizeRedraw repaints on every size change.
+			// The native control paints its client area, so UserPaint is turned off below. The
+			// buffering flags remove flicker, and ResizeRedraw repaints on every size change.
 			this.SetStyle(
 				ControlStyles.AllPaintingInWmPaint 
 				| ControlStyles.OptimizedDoubleBuffer 
 				| ControlStyles.ResizeRedraw 
 				| ControlStyles.UserPaint 
 				| ControlStyles.DoubleBuffer, true);
+			this.SetStyle(ControlStyles.UserPaint, false);
 		}
 
 		#endregion Constructor
