@@ -83,6 +83,24 @@ Public Class VoucherTests
     End Sub
 
     <Fact>
+    Public Sub NamesWithAnApostropheAreSavedAndLoadedBackAsTyped()
+        Dim j As Journal = NewJournal(1500D, 1500D)
+        Dim debit As AccountingAllocation = CType(j.LIST_ACCOUNTINGALLOCATIONS(0), AccountingAllocation)
+        debit.List_TaxBillAllocations.Add(New TaxBillAllocation With {.Name = "Ravi's TDS", .Amount = 150D})
+        Dim item As New InventoryAllocation With {.StockItemID = 4, .Quantity = 1D, .Rate = 1500D, .Amount = 1500D}
+        Dim batch As New BatchAllocation With {.BatchName = "B-12", .GodownName = "Main", .Quantity = 1D}
+        CType(batch.List_SerialNo, SerialNumbers).Add(New SerialNumber("Ravi's set"))
+        item.List_BatchAllocations.Add(batch)
+        debit.List_InventoryAllocations.Add(item)
+        j.Save()
+
+        Dim loaded As IAccountingAllocation = CType(Voucher.GetVoucher(j.PrimaryKeyID), Journal).LIST_ACCOUNTINGALLOCATIONS(0)
+        Assert.Equal("Ravi's TDS", Assert.Single(loaded.List_TaxBillAllocations).Name)
+        Dim loadedBatch As IBatchAllocation = Assert.Single(CType(Assert.Single(loaded.List_InventoryAllocations), InventoryAllocation).List_BatchAllocations)
+        Assert.Equal("Ravi's set", Assert.Single(loadedBatch.List_SerialNo).Name)
+    End Sub
+
+    <Fact>
     Public Sub SavingAgainReplacesTheLinesSavedBefore()
         Dim j As Journal = NewJournal(1500D, 1500D)
         j.Save()
