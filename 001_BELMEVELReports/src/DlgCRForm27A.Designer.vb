@@ -105,7 +105,6 @@ Partial Class DlgCRForm27A
         '
         Me.TabPage1.Brush = Nothing
         Me.TabPage1.Controls.Add(Me.txtEndDate)
-        Me.TabPage1.Controls.Add(Me.TabPage2)
         Me.TabPage1.Controls.Add(Me.txtStartDate)
         Me.TabPage1.Controls.Add(Me.Label18)
         Me.TabPage1.Controls.Add(Me.Label17)
@@ -165,17 +164,17 @@ Partial Class DlgCRForm27A
         Me.TabPage2.Controls.Add(Me.txtPlace)
         Me.TabPage2.Controls.Add(Me.txtDateOfReport)
         Me.TabPage2.Controls.Add(Me.cmbFormtype)
-        Me.TabPage2.Location = New System.Drawing.Point(-30, -1000)
+        Me.TabPage2.Location = New System.Drawing.Point(1, 20)
         Me.TabPage2.Name = "TabPage2"
         Me.TabPage2.ShowCloseButton = True
-        Me.TabPage2.Size = New System.Drawing.Size(0, 0)
+        Me.TabPage2.Size = New System.Drawing.Size(535, 251)
         Me.TabPage2.TabIndex = 1
         Me.TabPage2.Text = "Invoice"
         Me.TabPage2.ThemesEnabled = True
         '
         'txtOtherInformation
         '
-        Me.txtOtherInformation.Location = New System.Drawing.Point(0, 0)
+        Me.txtOtherInformation.Location = New System.Drawing.Point(8, 8)
         Me.txtOtherInformation.Multiline = True
         Me.txtOtherInformation.Name = "txtOtherInformation"
         Me.txtOtherInformation.Size = New System.Drawing.Size(200, 100)
@@ -184,7 +183,7 @@ Partial Class DlgCRForm27A
         '
         'txtNoOfAnnexures
         '
-        Me.txtNoOfAnnexures.Location = New System.Drawing.Point(0, 0)
+        Me.txtNoOfAnnexures.Location = New System.Drawing.Point(216, 104)
         Me.txtNoOfAnnexures.MaxLength = 16
         Me.txtNoOfAnnexures.Name = "txtNoOfAnnexures"
         Me.txtNoOfAnnexures.Size = New System.Drawing.Size(200, 20)
@@ -192,7 +191,7 @@ Partial Class DlgCRForm27A
         '
         'txtPreviousReceipt
         '
-        Me.txtPreviousReceipt.Location = New System.Drawing.Point(0, 0)
+        Me.txtPreviousReceipt.Location = New System.Drawing.Point(216, 128)
         Me.txtPreviousReceipt.MaxLength = 16
         Me.txtPreviousReceipt.Name = "txtPreviousReceipt"
         Me.txtPreviousReceipt.Size = New System.Drawing.Size(200, 20)
@@ -204,7 +203,7 @@ Partial Class DlgCRForm27A
         Me.txtDateTill.DataType = System.Type.[GetType]("System.DateTime")
         Me.txtDateTill.DisplayFormat = "dd-MMM-yyyy"
         Me.txtDateTill.DisplayNullDate = True
-        Me.txtDateTill.Location = New System.Drawing.Point(0, 0)
+        Me.txtDateTill.Location = New System.Drawing.Point(216, 80)
         Me.txtDateTill.Mask = "&00-&CLL-0000"
         Me.txtDateTill.Name = "txtDateTill"
         Me.txtDateTill.Size = New System.Drawing.Size(200, 20)
@@ -213,7 +212,7 @@ Partial Class DlgCRForm27A
         '
         'txtPlace
         '
-        Me.txtPlace.Location = New System.Drawing.Point(0, 0)
+        Me.txtPlace.Location = New System.Drawing.Point(216, 8)
         Me.txtPlace.MaxLength = 32
         Me.txtPlace.Name = "txtPlace"
         Me.txtPlace.Size = New System.Drawing.Size(200, 20)
@@ -226,7 +225,7 @@ Partial Class DlgCRForm27A
         Me.txtDateOfReport.DataType = System.Type.[GetType]("System.DateTime")
         Me.txtDateOfReport.DisplayFormat = "dd-MMM-yyyy"
         Me.txtDateOfReport.DisplayNullDate = True
-        Me.txtDateOfReport.Location = New System.Drawing.Point(0, 0)
+        Me.txtDateOfReport.Location = New System.Drawing.Point(216, 32)
         Me.txtDateOfReport.Mask = "&00-&CLL-0000"
         Me.txtDateOfReport.Name = "txtDateOfReport"
         Me.txtDateOfReport.Size = New System.Drawing.Size(200, 20)
@@ -238,9 +237,9 @@ Partial Class DlgCRForm27A
         Me.cmbFormtype.AutoCompleteMode = BELMEVEL.UI.Controls.ComboAutoCompleteMode.None
         Me.cmbFormtype.ContextMenu = Nothing
         Me.cmbFormtype.DisplayMember = Nothing
-        Me.cmbFormtype.DropDownWidth = 0
+        Me.cmbFormtype.DropDownWidth = 200
         Me.cmbFormtype.ForeColor = System.Drawing.Color.Black
-        Me.cmbFormtype.Location = New System.Drawing.Point(0, 0)
+        Me.cmbFormtype.Location = New System.Drawing.Point(216, 56)
         Me.cmbFormtype.Name = "cmbFormtype"
         Me.cmbFormtype.Size = New System.Drawing.Size(200, 21)
         Me.cmbFormtype.TabIndex = 0
@@ -515,7 +514,7 @@ Partial Class DlgCRForm27A
         Me.cmbState.AutoCompleteMode = BELMEVEL.UI.Controls.ComboAutoCompleteMode.None
         Me.cmbState.ContextMenu = Nothing
         Me.cmbState.DisplayMember = Nothing
-        Me.cmbState.DropDownWidth = 0
+        Me.cmbState.DropDownWidth = 172
         Me.cmbState.ForeColor = System.Drawing.Color.Black
         Me.cmbState.Location = New System.Drawing.Point(124, 86)
         Me.cmbState.Name = "cmbState"
