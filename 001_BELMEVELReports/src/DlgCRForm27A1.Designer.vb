@@ -354,14 +354,14 @@ Partial Class DlgCRForm27A1
         '
         'txtDateTill
         '
-        Me.txtDateTill.Location = New System.Drawing.Point(480, 168)
+        Me.txtDateTill.Location = New System.Drawing.Point(480, 56)
         Me.txtDateTill.Name = "txtDateTill"
         Me.txtDateTill.Size = New System.Drawing.Size(120, 20)
         Me.txtDateTill.TabIndex = 7
         '
         'txtPreviousReceipt
         '
-        Me.txtPreviousReceipt.Location = New System.Drawing.Point(480, 136)
+        Me.txtPreviousReceipt.Location = New System.Drawing.Point(480, 104)
         Me.txtPreviousReceipt.MaxLength = 15
         Me.txtPreviousReceipt.Name = "txtPreviousReceipt"
         Me.txtPreviousReceipt.Size = New System.Drawing.Size(120, 21)
@@ -369,7 +369,7 @@ Partial Class DlgCRForm27A1
         '
         'txtNoOfAnnexures
         '
-        Me.txtNoOfAnnexures.Location = New System.Drawing.Point(480, 112)
+        Me.txtNoOfAnnexures.Location = New System.Drawing.Point(480, 80)
         Me.txtNoOfAnnexures.MaxLength = 2
         Me.txtNoOfAnnexures.Name = "txtNoOfAnnexures"
         Me.txtNoOfAnnexures.Size = New System.Drawing.Size(120, 21)
@@ -381,7 +381,7 @@ Partial Class DlgCRForm27A1
         Me.txtOtherInformation.MaxLength = 150
         Me.txtOtherInformation.Multiline = True
         Me.txtOtherInformation.Name = "txtOtherInformation"
-        Me.txtOtherInformation.Size = New System.Drawing.Size(352, 40)
+        Me.txtOtherInformation.Size = New System.Drawing.Size(352, 21)
         Me.txtOtherInformation.TabIndex = 0
         '
         'txtPlace
@@ -421,7 +421,7 @@ Partial Class DlgCRForm27A1
         'DlgCRForm27A1
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
-        Me.ClientSize = New System.Drawing.Size(488, 417)
+        Me.ClientSize = New System.Drawing.Size(624, 512)
         Me.Controls.Add(Me.TabControlExt2)
         Me.Name = "DlgCRForm27A1"
         Me.Text = "Customize"

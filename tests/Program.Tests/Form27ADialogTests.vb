@@ -31,4 +31,13 @@ Public Class Form27ADialogTests
     Public Sub R41Form27AOpensAndItsInvoicePageShowsItsFields()
         AssertFieldsShow(CType(Activator.CreateInstance(GetType(DlgCRForm27A1).Assembly.GetType("BELMEVEL.Reports.DlgCRForm27A")), Form), "TabPage2")
     End Sub
+
+    <Fact>
+    Public Sub R41Form27A1ShowsItsBoxesOnItsPageTheDateTillAnnexuresAndLastReceiptBesideTheirLabels()
+        Dim dlg As New DlgCRForm27A1(New ParamTCS27B(), "3895")
+        AssertFieldsShow(dlg, "TabPageAdv1")
+        For Each box As String() In {({"txtDateTill", "Label13"}), ({"txtNoOfAnnexures", "Label12"}), ({"txtPreviousReceipt", "Label2"})}
+            Assert.Equal(CType(Field(dlg, box(1)), Control).Top, CType(Field(dlg, box(0)), Control).Top)
+        Next
+    End Sub
 End Class
