@@ -47,8 +47,8 @@ Partial Public Class DlgCRBalanceSheet
         chkVertical.Checked = DisplayOptions.ShowVertical
         chkDetailed.Checked = DisplayOptions.Detailed
         chkAsLiability.Checked = DisplayOptions.ShowAsLiability
-        ' Fills the valuation list before its index is set below; the same routine runs again when
-        ' the Load event fires.
+        ' Fills the valuation list before its index is set below; when the Load event fires the
+        ' same routine runs again and leaves the filled list and its index as they are.
         Call frmCustomize_Load(Nothing, Nothing)
         Me.cboValuation.SelectedIndex = DisplayOptions.iValType
         ' LeftAlign maps to rdoLA; every other alignment shows as rdoAL and is saved back as
@@ -102,7 +102,7 @@ Partial Public Class DlgCRBalanceSheet
     '**********
     Private Sub frmCustomize_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call AddControlsToCollection()
-        Call FillValuationType()
+        If cboValuation.Properties.Items.Count = 0 Then Call FillValuationType()
         ' Called from UpdateControls the form is not yet visible, so this disables chkPercent;
         ' only ticking chkVertical enables it again.
         If Me.DisplayOptions.ShowVertical = False Or Visible = False Then

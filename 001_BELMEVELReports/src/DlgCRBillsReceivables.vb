@@ -259,6 +259,7 @@ Imports GridExtensions
                 Me.grd.Obj.Item(rowIndex + 1 + 1, 2) = CType(value, Integer) + 1
             End If
         End If
+        Return True
     End Function
 
 #Region "Grid Events"

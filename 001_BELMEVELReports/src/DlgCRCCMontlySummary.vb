@@ -70,6 +70,7 @@ Public Class DlgCRCCMontlySummary
     ''' Update all the control(s) from object provided
     ''' </summary>
     Public Sub UpdateControls(ByVal prop As Object) Implements IReportCustomizeDialog.UpdateControls
+        DisplayOptions = CType(prop, ParamCCMonthly)
         ' The cost centre is matched by the combo's value, but periodicity is stored and restored
         ' as its displayed text.
         FillCostCenter()

@@ -28,10 +28,10 @@ Imports Syncfusion.Windows.Forms.Tools
 
     ''' <summary>
     ''' prop must not be Nothing, or reading its WindowID below throws. The optional tab flags
-    ''' default to True and, with strWindowID, go straight to the base dialog.
+    ''' default to True and, with selectControl, go straight to the base dialog.
     ''' </summary>
     Public Sub New(ByVal prop As ParamColumnarRegister, ByVal strWindowID As String, Optional ByVal bFontTab As Boolean = True, Optional ByVal bChartTab As Boolean = True, Optional ByVal bDateTab As Boolean = True, Optional ByVal eTab As eTabIndex = eTabIndex.Customized, Optional ByVal iUserTabIndex As Integer = 0, Optional ByVal selectControl As Object = Nothing)
-        MyBase.New(bFontTab, bChartTab, bDateTab, eTab, iUserTabIndex, strWindowID)
+        MyBase.New(bFontTab, bChartTab, bDateTab, eTab, iUserTabIndex, selectControl)
         'This call is required by the Windows Form Designer.
         InitializeComponent()
 

@@ -35,6 +35,7 @@ Public Class DlgCRLedgerPaymentPerformance
   Private Sub frmCustomize_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Controls take their values from DisplayOptions only on Load; UpdateControls swaps the
         ' object without refreshing them.
+        FillLedgerCombo()
         Me.CboLedgerName.ComboValue = Me.DisplayOptions.LedgerName
         Me.chkDetailed.Checked = Me.DisplayOptions.Detailed
   End Sub
@@ -46,7 +47,7 @@ Public Class DlgCRLedgerPaymentPerformance
             SQL.DoubleQ(SQL.Group.DEBTORS) & SQL.AndOrOr & _
             SQLString.WhereLikeGroup & _
             SQL.DoubleQ(SQL.Group.CREDITORS) & _
-            SQLString.OrderBy & SQL.DoubleQ(SQLString.FN_LEDGERNAME), _
+            SQLString.OrderBy & SQLString.FN_LEDGERNAME, _
             "Ledger_Name")
   End Sub
   Public Function GetObjectToSerialize() As Object Implements IReportCustomizeDialog.GetObjectToSerialize

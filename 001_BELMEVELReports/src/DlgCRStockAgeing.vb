@@ -242,12 +242,14 @@ Partial Public Class DlgCRStockAgeing
         ' Integer division gives the row count. For example, 6 fields make 3 rows, and with 7
         ' fields the odd one is not counted.
         Me.grd.numberNonBlankRows = rowCount \ 2
-        For i As Integer = 0 To rowCount - 1
+        ' The leading "0" and cUIOptionsDef pair is skipped; each From / To pair after it fills the
+        ' From and To columns of its row (the first pair row 1).
+        For i As Integer = 2 To rowCount - 1
             Dim rowColToUse As Integer = i \ 2
             If i Mod 2 = 0 Then
-                Call grd.setRangeData(1, rowColToUse, 1, rowColToUse, arrAps(i))
+                Call grd.setRangeData(rowColToUse, 0, rowColToUse, 0, arrAps(i))
             Else
-                Call grd.setRangeData(1, rowColToUse, 1, rowColToUse, arrAps(i))
+                Call grd.setRangeData(rowColToUse, 1, rowColToUse, 1, arrAps(i))
             End If
         Next
     End Sub
