@@ -761,7 +761,7 @@ End Interface
 
     Private Sub HasPermissionToSave()
         Try
-
+            GeneralValidation.HasPermissionToSave(Me.IsNew, WID.Masters.Accounts.Groups)
         Catch ex As Exception
             Throw ex
         End Try
@@ -770,7 +770,7 @@ End Interface
 
     Private Sub HasPermissionToDelete()
         Try
-
+            GeneralValidation.HasPermissionToDelete(WID.Masters.Accounts.Groups)
         Catch ex As Exception
             Throw ex
         End Try

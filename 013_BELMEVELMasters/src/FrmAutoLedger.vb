@@ -219,11 +219,15 @@ Public Class FrmAutoLedger
         End Select
     End Sub
 
+    ''' <summary>Tells the user (message 174) and closes the screen once it has loaded.</summary>
     Private Sub AccessDenied()
+        MessageWindow.ShowDialog(174)
+        BeginInvoke(New MethodInvoker(AddressOf Close))
     End Sub
 
+    ''' <summary>Whether the user may create ledgers here (the home module's access check).</summary>
     Private Function VerifySecurity() As Boolean
-
+        Return GeneralValidation.VerifySecurity(WID.Masters.Accounts.Ledger, eSaveModeType.Create)
     End Function
 
 End Class

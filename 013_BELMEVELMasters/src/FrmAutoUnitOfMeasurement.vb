@@ -149,11 +149,15 @@ Public Class FrmAutoUnitOfMeasurement
     Private Sub LedgersTree_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
     End Sub
 
+    ''' <summary>Tells the user (message 174) and closes the screen once it has loaded.</summary>
     Private Sub AccessDenied()
+        MessageWindow.ShowDialog(174)
+        BeginInvoke(New MethodInvoker(AddressOf Close))
     End Sub
 
+    ''' <summary>Whether the user may create units of measure here (the home module's access check).</summary>
     Private Function VerifySecurity() As Boolean
-
+        Return GeneralValidation.VerifySecurity(WID.Masters.Inventory.UnitsOfMeasure, eSaveModeType.Create)
     End Function
 
 End Class

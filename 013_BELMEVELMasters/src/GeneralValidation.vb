@@ -43,13 +43,13 @@ Class GeneralValidation
         ''''''''''''''''''''''''''''''''''''''''''''
         Select Case IsAddMode
             Case True
-                VerifySecurity(WindowID, eSaveModeType.Create)
+                If Not VerifySecurity(WindowID, eSaveModeType.Create) Then Throw New System.Security.SecurityException("Access denied: " & eSaveModeType.Create.ToString())
             Case False
-                VerifySecurity(WindowID, eSaveModeType.Alter)
+                If Not VerifySecurity(WindowID, eSaveModeType.Alter) Then Throw New System.Security.SecurityException("Access denied: " & eSaveModeType.Alter.ToString())
         End Select
     End Sub
     Public Shared Sub HasPermissionToDelete(ByVal WindowID As String)
-        VerifySecurity(WindowID, eSaveModeType.Delete)
+        If Not VerifySecurity(WindowID, eSaveModeType.Delete) Then Throw New System.Security.SecurityException("Access denied: " & eSaveModeType.Delete.ToString())
     End Sub
     Public Shared Function GetPrimaryKeyIDByRemoteID(ByVal TableName As String, ByVal RemoteID As String) As Integer
         Dim intTextId As Integer

@@ -17,10 +17,11 @@ Public Class MasterFactory
     ''' <param name="sWID">Form ID</param>
     ''' <param name="ModeCA">Criteria</param>
     ''' <returns>True if hasaccess false otherwise</returns>
-    ''' <remarks></remarks>
+    ''' <remarks>The home module's VerifyAccess throws when the user may not; the denial is then shown.</remarks>
     Public Function VerifySecurity(ByVal sWID As String, ByVal ModeCA As eSaveModeType) As Boolean
 
         Try
+            WindowView.GetHomeModule.VerifyAccess(sWID, ModeCA)
             Return True
         Catch ex As Exception
             AccessDenied()

@@ -266,6 +266,7 @@ Public Class StockCategory
 
     Private Sub HasPermissionToDelete()
         logger.Info("Permission Checks")
+        GeneralValidation.HasPermissionToDelete(WID.Masters.Inventory.StockCategories)
     End Sub
 #End Region
 

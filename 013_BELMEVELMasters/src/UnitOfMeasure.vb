@@ -193,6 +193,7 @@ Imports belmevel.Accounting
        End Sub
 
        Public Overrides Sub Save()
+           HasPermissionToSave()
            BeginTransaction()
            ' A symbol that is already in use throws CheckException from InternalSave.
            InternalSave()
@@ -224,10 +225,12 @@ Imports belmevel.Accounting
        End Function
        Private Sub HasPermissionToSave()
            CheckPermission(UserAction.Save)
+           GeneralValidation.HasPermissionToSave(IsNew, WID.Masters.Inventory.UnitsOfMeasure)
        End Sub
 
        Private Sub HasPermissionToDelete()
            CheckPermission(UserAction.Delete)
+           GeneralValidation.HasPermissionToDelete(WID.Masters.Inventory.UnitsOfMeasure)
        End Sub
 
        Protected Overrides Sub SetDefault()

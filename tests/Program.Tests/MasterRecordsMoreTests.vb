@@ -132,4 +132,30 @@ Public Class MasterRecordsMoreTests
                 Assert.Equal({"Purchase Order", "Sales Order"}, include.CheckedItems.Cast(Of Object)().Select(Function(i) i.ToString()).OrderBy(Function(n) n).ToArray())
             End Sub)
     End Sub
+
+    ''' <summary>
+    ''' Account groups, units of measure and stock categories are saved and deleted only as the company's security
+    ''' (Tools > Security) lets their windows: at level 1 a save or delete is refused, at 2 a delete; at 3 a unit is saved.
+    ''' </summary>
+    <Fact>
+    Public Sub GroupsUnitsAndCategoriesAreSavedAndDeletedOnlyAsTheSecurityLets()
+        db.Execute("HomeCo", "INSERT INTO gemSecurity (WindowID, WindowText, SecurityLevel) VALUES ('" & WID.Masters.Accounts.Groups & "', 'Groups', 1)",
+                   "INSERT INTO gemSecurity (WindowID, WindowText, SecurityLevel) VALUES ('" & WID.Masters.Inventory.UnitsOfMeasure & "', 'Units', 1)",
+                   "INSERT INTO gemSecurity (WindowID, WindowText, SecurityLevel) VALUES ('" & WID.Masters.Inventory.StockCategories & "', 'Categories', 2)")
+        Try
+            WithMain(Sub(main)
+                         Dim group As IAccountGroup = New BELMEVEL.Masters.AccountGroupView().CreateGroup()
+                         Assert.Throws(Of System.Security.SecurityException)(Sub() group.Save())
+                         Assert.Throws(Of System.Security.SecurityException)(Sub() group.Delete())
+                         Dim unit As IUnitOfMeasure = New BELMEVEL.Masters.UnitOfMeasureView().CreateUnitOfMeasure()
+                         unit.SymbolName = "Crate"
+                         Assert.Throws(Of System.Security.SecurityException)(Sub() unit.Save())
+                         Assert.Throws(Of System.Security.SecurityException)(Sub() Call New BELMEVEL.Masters.StockCategory(New BELMEVEL.Masters.StockCategoryView()).Delete())
+                         db.Execute("HomeCo", "UPDATE gemSecurity SET SecurityLevel = 3")
+                         unit.Save()
+                     End Sub)
+        Finally
+            db.Execute("HomeCo", "DELETE FROM gemSecurity")
+        End Try
+    End Sub
 End Class

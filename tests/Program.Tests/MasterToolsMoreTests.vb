@@ -130,16 +130,43 @@ Public Class MasterToolsMoreTests
         Assert.Equal(1, db.Query("HomeCo", "SELECT ID FROM Project WHERE Name = 'Dam Works' AND SITE_ENGINEER = 'R. Iyer'").Rows.Count)
     End Sub
 
+    ''' <summary>The auto-create screens opened in the main window, as the masters gallery opens them.</summary>
     <Fact>
     Public Sub AutoCreateScreensShowTheirGroupTreeAndGenerateButton()
-        For Each screen As Form In New Form() {New BELMEVEL.Masters.FrmAutoLedger, New BELMEVEL.Masters.FrmAutoUnitOfMeasurement}
-            Using screen
-                screen.Show()
-                Application.DoEvents()
-                Assert.True(CType(Field(screen, "tlAccounts"), Control).Visible)
-                Assert.Equal("Generate", CType(Field(screen, "cmdGenerate"), Control).Text)
-                Assert.StartsWith("Auto Create", CType(Field(screen, "lblTitle"), Label).Text)
-            End Using
-        Next
+        WithMain(Sub(main)
+                     For Each screen As Form In New Form() {New BELMEVEL.Masters.FrmAutoLedger, New BELMEVEL.Masters.FrmAutoUnitOfMeasurement}
+                         Using screen
+                             screen.MdiParent = main
+                             screen.Show()
+                             Application.DoEvents()
+                             Assert.True(CType(Field(screen, "tlAccounts"), Control).Visible)
+                             Assert.Equal("Generate", CType(Field(screen, "cmdGenerate"), Control).Text)
+                             Assert.StartsWith("Auto Create", CType(Field(screen, "lblTitle"), Label).Text)
+                         End Using
+                     Next
+                 End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' An auto-create screen stays open only when the company's security (Tools > Security) lets ledgers (units of
+    ''' measure) be created: at level 1 (display and print) the user is told and the screen closes.
+    ''' </summary>
+    <Fact>
+    Public Sub AutoCreateScreensCloseWhenLedgersOrUnitsMayNotBeCreated()
+        db.Execute("HomeCo", "INSERT INTO gemSecurity (WindowID, WindowText, SecurityLevel) VALUES ('" & WID.Masters.Accounts.Ledger & "', 'Ledger', 1)",
+                   "INSERT INTO gemSecurity (WindowID, WindowText, SecurityLevel) VALUES ('" & WID.Masters.Inventory.UnitsOfMeasure & "', 'Units', 1)")
+        Try
+            WithMain(Sub(main)
+                         For Each screen As Form In New Form() {New BELMEVEL.Masters.FrmAutoLedger, New BELMEVEL.Masters.FrmAutoUnitOfMeasurement}
+                             screen.MdiParent = main
+                             Dim seen As List(Of String) = VoucherJobsTests.Answering(Sub(box) box.Close(), Sub() screen.Show())
+                             Application.DoEvents()
+                             Assert.Equal({"You do not have the rights to open this window."}, seen)
+                             Assert.True(screen.IsDisposed, screen.Name)
+                         Next
+                     End Sub)
+        Finally
+            db.Execute("HomeCo", "DELETE FROM gemSecurity")
+        End Try
     End Sub
 End Class

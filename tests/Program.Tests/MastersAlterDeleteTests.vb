@@ -131,4 +131,25 @@ Public Class MastersAlterDeleteTests
         Assert.Equal(0, rateCount("SEK"))
         Assert.Equal(1, db.Query("HomeCo", "SELECT Currency_ID FROM tblCurrency WHERE Currency_Name = 'SEK'").Rows.Count)
     End Sub
+
+    ''' <summary>
+    ''' The gallery opens a master to be altered only when the company's security (Tools > Security) lets
+    ''' its window be altered: at level 1 (display and print) the user is told, and no screen opens; at 2 it opens.
+    ''' </summary>
+    <Fact>
+    Public Sub MasterWhoseWindowMayOnlyBeDisplayedIsNotOpenedToAlter()
+        db.Execute("HomeCo", "INSERT INTO gemSecurity (WindowID, WindowText, SecurityLevel) VALUES ('" & WID.Masters.Inventory.Brand & "', 'Brand', 1)")
+        Try
+            WithMain(Sub(main)
+                         Dim seen As List(Of String) = VoucherJobsTests.Answering(Sub(box) box.Close(), Sub() Call New BELMEVEL.Masters.MasterFactory().Show(WID.Masters.Inventory.Brand))
+                         Assert.Equal({"You do not have the rights to open this window."}, seen)
+                         Assert.Empty(main.MdiChildren.OfType(Of BELMEVEL.Masters.frmBrand)())
+                         db.Execute("HomeCo", "UPDATE gemSecurity SET SecurityLevel = 2")
+                         Call New BELMEVEL.Masters.MasterFactory().Show(WID.Masters.Inventory.Brand)
+                         Assert.Single(main.MdiChildren.OfType(Of BELMEVEL.Masters.frmBrand)())
+                     End Sub)
+        Finally
+            db.Execute("HomeCo", "DELETE FROM gemSecurity")
+        End Try
+    End Sub
 End Class

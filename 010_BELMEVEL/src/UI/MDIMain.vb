@@ -423,6 +423,23 @@ Partial Public Class MDIMain
         If HomePage IsNot Nothing AndAlso Not HomePage.IsDisposed Then HomePage.LoadForm()
     End Sub
 
+    ''' <summary>
+    ''' The masters' access check (013 GeneralValidation.VerifySecurity, MasterFactory): a SecurityException when the open
+    ''' company's security (Tools > Security) does not let the user create, alter or delete (ModeCA) in the window of sWID;
+    ''' with no company open everything is allowed.
+    ''' </summary>
+    Public Sub VerifyAccess(ByVal sWID As String, ByVal ModeCA As eSaveModeType)
+        If BELMEVELInstance Is Nothing OrElse BELMEVELInstance.Company Is Nothing Then Exit Sub
+        Dim info As ISecurityInfo = BELMEVELInstance.Company.GetSecurity(sWID)
+        Dim allowed As Boolean
+        Select Case ModeCA
+            Case eSaveModeType.Create : allowed = info.AllowCreate
+            Case eSaveModeType.Alter : allowed = info.AllowAlter
+            Case eSaveModeType.Delete : allowed = info.AllowDelete
+        End Select
+        If Not allowed Then Throw New System.Security.SecurityException("Access denied: " & ModeCA.ToString())
+    End Sub
+
     Private Sub ProcessNavigateCommand(ByVal accl As Accelerators)
         Dim gallery As Form = Nothing
         Select Case accl
