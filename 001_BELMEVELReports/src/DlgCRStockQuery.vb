@@ -116,7 +116,7 @@
                 MiscGUI.FillListUT(.Items, gCon, SQLAppData.gSQLLoadAccountNames)
             Else
                 MiscGUI.FillListUT(.Items, gCon, SQLAppData.gSQLLoadAccountNames_ForStkI & " WHERE sti.sDisplayName='" & _
-                                    cboStockItem.Text.Replace("'", "''") & "'")
+                                    cboAppStkItemName.Text.Replace("'", "''") & "'")
             End If
         End With
     End Sub

@@ -17,6 +17,7 @@ Imports BELMEVEL.DAL
         'Add any initialization after the InitializeComponent() call
 
         DisplayOptions = prop
+        Me.sWindowID = strWindowID
 
         Me.UpdateControls(prop)
 

@@ -65,6 +65,7 @@ End Class
         'Add any initialization after the InitializeComponent() call
 
         DisplayOptions = prop
+        Me.sWindowID = strWindowID
 
         Me.UpdateControls(prop)
 
@@ -110,6 +111,7 @@ End Class
         'Add any initialization after the InitializeComponent() call
 
         DisplayOptions = prop
+        Me.sWindowID = strWindowID
 
         ' UpdateControls passes the options on to SetControls, so this call has to come after
         ' InitializeComponent has created the controls.
@@ -192,6 +194,7 @@ End Class
         'Add any initialization after the InitializeComponent() call
 
         DisplayOptions = prop
+        Me.sWindowID = strWindowID
 
         Me.UpdateControls(prop)
 

@@ -368,7 +368,7 @@ Imports DRADEREL
                 sb.Append(" </td>")
                 sb.Append("</tr>")
             End If
-            sql = "tblTwosidedData.LedgerID=" & CSTLedgerID
+            sql = VouchersData.SelectQuery & VouchersData.JoinQuery & " where tblTwosidedData.LedgerID=" & CSTLedgerID
             sql &= " and tblVouchers.RefNo='" & vouchersID1 & "'"
             Dim sdfo As System.Data.SqlClient.SqlDataReader = GetRecordsDR(sql, "tblVouchers.VouchersID")
             Dim tempValue As Double = 0.0

@@ -118,7 +118,6 @@ Partial Public Class frmAnnexure1
         ' *** Retrieve only those debtors which have isgroup=0
         cWhere = " Parentid in (12,27) and isgroup = 0"
 
-        Dim rsLedger As Object = Nothing
         Dim sqlCmd As TPPDB.DAL.SqlCommand
         Dim sqlDa As TPPDB.DAL.SqlDataAdapter
         Dim ds As New DataSet

@@ -212,6 +212,7 @@ End Class
                 ReportOptions.DeSerialize(CType(DisplayOptions, Object), fileName)
                 ParamToControl()
             Else
+                If DisplayOptions Is Nothing Then DisplayOptions = New ParamChallanSummary
                 SetParam(DisplayOptions)
             End If
         Catch ex As Exception

@@ -61,8 +61,8 @@ Imports TPPIAPI.Factories.Implementation
     End Sub
 
     ''' <summary>
-    ''' The grid is hidden and Save is disabled while the grid is rebuilt. The grid is shown and
-    ''' focused again at the end.
+    ''' The grid is hidden and Save is disabled while the grid is rebuilt. The grid is shown,
+    ''' Save enabled and the grid focused again at the end.
     ''' </summary>
     Private Sub RefreshReport(ByVal sender As Object)
         DebugStream("CST Register")
@@ -87,6 +87,7 @@ Imports TPPIAPI.Factories.Implementation
         End If
 
         GridControl1.Visible = True
+        cmdSave.Enabled = True
         GridControl1.Focus()
     End Sub
 

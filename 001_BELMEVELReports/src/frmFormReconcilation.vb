@@ -100,8 +100,9 @@ Imports CSLCommon.Interface
         Dim intitialbankamount As Decimal = SQLHelper.ExecuteScalar("Select BankAmount from classes where cls_id='" & Replace(CStr(DisplayOptions.ClassID), "'", "''") & "'")
         gcBase.Float(DataRow, ECOL.VoucherNo) = intitialbankamount
         ' The debit total starts from the opening amount, so the debit grand total includes
-        ' it.
+        ' it; FillVouchers adds each voucher's amount to its side.
         DrTotal = intitialbankamount
+        CrTotal = 0
         DataRow = DataRow + 1
 
         ' FillVouchers takes DataRow ByRef and moves it one row per voucher row. After the
@@ -184,7 +185,8 @@ Imports CSLCommon.Interface
     ''' <summary>
     ''' Rows whose DRCR is exactly "Dr" go to the debit column with a "To" prefix and get their
     ''' bank date written. Every other value goes to the credit column with "By" and a static
-    ''' bank date cell. An empty collection leaves datarow unchanged.
+    ''' bank date cell. Each amount is added to DrTotal or CrTotal. An empty collection leaves
+    ''' datarow unchanged.
     ''' </summary>
     Private Sub FillVouchers(ByRef datarow As Integer, ByVal vrs As Collection.DayBook.VoucherRowCollection)
         Dim i As Integer
@@ -201,6 +203,7 @@ Imports CSLCommon.Interface
                 ' The form number joins three text and number pairs with no separator.
                 gcBase.Alpha(datarow, ECOL.FormNo) = vrs.Item(i).StringVch1 & vrs.Item(i).NumericVch1 & vrs.Item(i).StringVch2 & vrs.Item(i).NumericVch2 & vrs.Item(i).StringVch3 & vrs.Item(i).NumericVch3
                 gcBase.Float(datarow, ECOL.DrAmount) = vrs.Item(i).Amount
+                DrTotal += vrs.Item(i).Amount
             Else
                 gcBase.Date(datarow, ECOL.VDate) = vrs.Item(i).VoucherDate
                 gcBase.Alpha(datarow, ECOL.PARTICULARS) = "By " & vrs.Item(i).LedgerName
@@ -210,6 +213,7 @@ Imports CSLCommon.Interface
                 gcBase.Cells(datarow, ECOL.Bank_Date).CellType = GridCellTypeName.StaticText
                 gcBase.Alpha(datarow, ECOL.FormNo) = vrs.Item(i).StringVch1 & vrs.Item(i).NumericVch1 & vrs.Item(i).StringVch2 & vrs.Item(i).NumericVch2 & vrs.Item(i).StringVch3 & vrs.Item(i).NumericVch3
                 gcBase.Float(datarow, ECOL.CrAmount) = vrs.Item(i).Amount
+                CrTotal += vrs.Item(i).Amount
             End If
             datarow = datarow + 1
         Next

@@ -136,7 +136,7 @@ Imports Syncfusion.Windows.Forms.Grid
         Dim oData As New LedgerForexGainLossData
         oData.Options = DisplayOptions
         Dim xmlData As BELMEVEL.Reports.Collection.LedgerForexGainLoss.Data = oData.FillXml()
-
+        Return xmlData?.ToString()
     End Function
 
 #End Region

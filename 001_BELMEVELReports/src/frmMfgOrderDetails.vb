@@ -209,9 +209,9 @@ Partial Public Class frmMfgOrderDetails
         '' For each row - 
         For Each row As DataRow In Rs.Rows
             ' In VB, a local declared inside a loop without an initializer keeps its value from
-            ' the previous iteration. So when one of the queries below returns no rows, the figure
-            ' from the previous order stands rather than zero. stProcessName is declared outside
-            ' the loop and carries over the same way.
+            ' the previous iteration, so when one of the queries below returns no rows, its Else
+            ' sets the figures back to zero (and the process name, declared outside the loop, to
+            ' none) rather than letting the previous order's stand.
             Dim OrderNumber As Int64
             Dim parentNode As Object
 
@@ -261,7 +261,7 @@ Partial Public Class frmMfgOrderDetails
                 NetOpeningQty = CDbl(Rs1.Rows(0).Item(1))
                 NetOpeningDate = Rs1.Rows(0).Item(3)
             Else
-
+                NetOpeningQty = 0 : NetOpeningDate = Nothing
             End If
 
             ' Get the closing stock for both durable and non-durable items
@@ -279,7 +279,7 @@ Partial Public Class frmMfgOrderDetails
                 NetClosingValue = Rs1.Rows(0).Item(1) 'amount
 
             Else
-
+                NetClosingQty = 0 : NetClosingRate = 0 : NetClosingValue = 0
             End If
 
 
@@ -289,7 +289,7 @@ Partial Public Class frmMfgOrderDetails
             If Rs1.Rows.Count > 0 Then
                 NetGrossValue = Rs1.Rows(0).Item(1)
             Else
-
+                NetGrossValue = 0
             End If
 
             '' Get and save the deduction cost for durable and non-durable items.
@@ -302,7 +302,7 @@ Partial Public Class frmMfgOrderDetails
                 NetCostQty = Rs1.Rows(0).Item(2)
 
             Else
-
+                NetCostValue = 0 : NetCostQty = 0
             End If
 
             '' Get the process name and its start and end dates for the order
@@ -312,6 +312,8 @@ Partial Public Class frmMfgOrderDetails
                 stProcessName = Rs1.Rows(0).Item(0)
                 stProcessStartDate = Rs1.Rows(0).Item(1)
                 stProcessEndDate = Rs1.Rows(0).Item(2)
+            Else
+                stProcessName = "" : stProcessStartDate = Nothing : stProcessEndDate = Nothing
             End If
 
             ' The parent caption reads "<order> [<process>]: <date>", with the date converted to

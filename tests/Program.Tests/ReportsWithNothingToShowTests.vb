@@ -60,4 +60,12 @@ Public Class ReportsWithNothingToShowTests
                                         Assert.True(report.IsDisposed)
                                     End Sub)
     End Sub
+
+    <Fact>
+    Public Sub CstRegisterRefreshedByEnterCanStillBeSaved()
+        FromGallery("Cst", Sub(main, report)
+                               GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(report, New Object() {New KeyEventArgs(Keys.Enter)})
+                               Assert.True(CType(Field(report, "cmdSave"), Control).Enabled)
+                           End Sub)
+    End Sub
 End Class

@@ -15,8 +15,12 @@ Public Module modStart
 	End Sub
 
 	Public Function FormatDateX(ByVal dt As DateTime, ByVal fmt As eDateFormat) As String
-		' Day, abbreviated month name and four-digit year, separated by spaces. Month names follow
-		' the current culture.
+		' Day, month and four-digit year in the format asked for; the others are spaced with an
+		' abbreviated month name. Month names follow the current culture.
+		Select Case fmt
+			Case eDateFormat.DDMMMYYYY : Return dt.ToString(DDMMMYYYY)
+			Case eDateFormat.DDMMYYYY : Return dt.ToString(DDMMYYYY)
+		End Select
 		Return dt.ToString(DD_MMM_YYYY)
 	End Function
 
