@@ -14,13 +14,13 @@ Imports ADODB
 
     Private data As Collection.BalanceSheet.Data
     Private cNett As Decimal
-    Private rsGroup As ADODB.Recordset
-    Private rsOpenBal As ADODB.Recordset
+    <NonSerialized()> Private rsGroup As ADODB.Recordset
+    <NonSerialized()> Private rsOpenBal As ADODB.Recordset
     'For Forex
     'Variables are used
-    Private rsForex, rsOpForex, rsLedgerForex As ADODB.Recordset
+    <NonSerialized()> Private rsForex, rsOpForex, rsLedgerForex As ADODB.Recordset
     ' Added dec 01 2011 for faster Process
-    Private rsIndex As ADODB.Recordset
+    <NonSerialized()> Private rsIndex As ADODB.Recordset
     ''' <summary>
     ''' Hashtable keys are unique. Add with a key already present throws, while assigning
     ''' through the indexer replaces the old value.

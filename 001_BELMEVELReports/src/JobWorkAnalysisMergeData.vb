@@ -91,9 +91,10 @@ Imports tr = BELMEVEL.Reports.Data.JobWorkAnalysisTableAdapters
 
 #Region " Add a column to the current options"
     Public Overrides Sub AddColumn(ByVal startDate As Date, ByVal endDate As Date, ByVal companyKey As Integer)
-        ' The column is added to DisplayOptions, while DoDisplay regenerates from the options
-        ' array.
+        ' The column is added to DisplayOptions and the options array rebuilt from its columns
+        ' before DoDisplay regenerates from it.
         DisplayOptions.AddColumn(startDate, endDate, companyKey)
+        UpdateDisplayOptions()
         DoDisplay()
     End Sub
 #End Region

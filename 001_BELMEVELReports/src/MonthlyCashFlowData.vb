@@ -215,8 +215,19 @@ Imports bp = BELMEVEL.BusinessParty
         End While
         Return coll
     End Function
+    ''' <summary>The period in rows of one day each, each named by its date.</summary>
     Private Function GetDailyData() As MonthlyCashFlowRowCollection
-
+        Dim coll As New MonthlyCashFlowRowCollection
+        Dim dtTemp As Date = Options.PeriodStartDate
+        While dtTemp <= Options.PeriodEndDate
+            Dim Row As New MonthlyCashFlowRow With {.StartDate = dtTemp, .RangeMin = dtTemp, .RangeMax = dtTemp}
+            Row.Particulars = Format(dtTemp, "d-MMM-yyyy")
+            Row.ColumnID = "D_" & Format(dtTemp, "ddMMMyy")
+            FillAmount(0, 0, Row)
+            coll.Add(Row)
+            dtTemp = dtTemp.AddDays(1)
+        End While
+        Return coll
     End Function
     Private Function GetWeekData() As MonthlyCashFlowRowCollection
     End Function

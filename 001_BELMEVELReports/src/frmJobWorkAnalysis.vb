@@ -91,7 +91,9 @@ Partial Public Class frmJobWorkAnalysis
         End If
 
         ' The merge-data object is reused across refreshes and cleared first, so rows from the
-        ' previous run do not carry into this one.
+        ' previous run do not carry into this one. A refresh while the previous run is still
+        ' building is left to that run, which builds from the same merge object.
+        If BackgroundReportWorker.IsBusy Then Exit Sub
         jobDataMerge.Clear()
         BackgroundReportWorker.RunWorkerAsync()
 

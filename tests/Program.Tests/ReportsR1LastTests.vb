@@ -23,6 +23,14 @@ Partial Public Class ReportsR1Tests
     End Sub
 
     <Fact>
+    Public Sub R11MonthlyCashFlowByDayListsEachDay()
+        WithMain(Sub(main)
+                     Dim report As Form = CType(New ReportsFactory().ShowReport("MonthlyCashFlow", New ParamMonthlyCashFlow With {.StartDate = New Date(2026, 12, 14), .EndDate = New Date(2026, 12, 16), .Periodicity = Periodicity.Daily}), Form)
+                     Assert.Equal({"14-Dec-2026 0 0 0", "15-Dec-2026 12000 10000 2000", "16-Dec-2026 0 0 0"}, Lines(report, 1, 2, 3, 4))
+                 End Sub)
+    End Sub
+
+    <Fact>
     Public Sub R11MonthlyFundFlowShowsTheWorkingCapitalMonthByMonth()
         WithMain(Sub(main)
                      Open("MonthlyFundFlow")

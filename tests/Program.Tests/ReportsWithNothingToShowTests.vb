@@ -60,4 +60,22 @@ Public Class ReportsWithNothingToShowTests
                                         Assert.True(report.IsDisposed)
                                     End Sub)
     End Sub
+
+    <Fact>
+    Public Sub JobWorkAnalysisRefreshedAgainWhileItsRunIsBuildingDoesNotThrow()
+        FromGallery("JobWorkAnalysis", Sub(main, report)
+                                           ' No message is pumped between the two, so the first run is still busy at the second.
+                                           CType(report, BELMEVEL.IReportForm).SetParam()
+                                           CType(report, BELMEVEL.IReportForm).SetParam()
+                                           Application.DoEvents()
+                                       End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub JobWorkAnalysisAddColumnGivesEachColumnItsOptions()
+        Dim merge As New JobWorkAnalysisMergeData With {.DisplayOptions = New ParamJobWorkAnalysis With {.StartDate = New Date(2026, 4, 1), .EndDate = New Date(2027, 3, 31)}}
+        merge.AddColumn(New Date(2026, 11, 1), New Date(2026, 11, 30), 0)
+        merge.AddColumn(New Date(2026, 12, 1), New Date(2026, 12, 31), 0)
+        Assert.Equal({New Date(2026, 11, 1), New Date(2026, 12, 1)}, merge.GetDisplayOptions().Select(Function(o) o.StartDate))
+    End Sub
 End Class
