@@ -344,12 +344,10 @@ Imports Syncfusion.Windows.Forms.Grid
             If .CurrentCell.RowIndex <> 0 AndAlso colIndex <> ECOL.FBT Then
                 ' New Ledgerstatement Report
                 Me.Cursor = Cursors.WaitCursor
-                ' Moves up one row only when both this row and the one above have no ledger name.
-                If String.IsNullOrEmpty(.Item(rowIndex, ECOL.LedgerName).Text) Then
-                    If String.IsNullOrEmpty(.Item(rowIndex - 1, ECOL.LedgerName).Text) Then
-                        rowIndex -= 1
-                    End If
-                End If
+                ' Moves up to the row that shows the ledger name; its repeated rows below leave it blank.
+                Do While String.IsNullOrEmpty(.Item(rowIndex, ECOL.LedgerName).Text)
+                    rowIndex -= 1
+                Loop
                 Dim WhichColumn As Int16 = GetSelectedColumn(rowIndex)
 
                 Dim LedgerName As String

@@ -170,8 +170,8 @@ Imports BELMEVEL.Reports.Pref
         ' Column 54 of the top visible row holds the unique index of the Details main row. Column
         ' 15 of the chosen row holds the sub-row's index. Int32.Parse throws FormatException on
         ' text that is not a number.
-        If Not Collection.MonthlyVoucherRegister.Instance.Group("Details").GetRowFromUniqueIndex(Int32.Parse(grd(grd.TopIndex, 54).Text), MainRow) Then Beep()
-        If Not MainRow.GetRowFromUniqueIndex(CInt(grd(rowIndex, 15).Text), SubRow) Then Beep()
+        If Not Collection.MonthlyVoucherRegister.Instance.Group("Details").GetRowFromUniqueIndex(Int32.Parse(grd(grd.TopIndex, 54).Text), MainRow) Then Beep() : Exit Sub
+        If Not MainRow.GetRowFromUniqueIndex(CInt(grd(rowIndex, 15).Text), SubRow) Then Beep() : Exit Sub
 
         ' The voucher is located by the sub-row's DataDateTime.
         dTrans = TransactionData.EditVoucher(DirectCast(SubRow("DataDateTime").Value, DateTime))
