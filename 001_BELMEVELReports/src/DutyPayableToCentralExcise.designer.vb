@@ -104,6 +104,7 @@ Partial Class DutyPayableToCentralExcise
         '
         'ReportHeader
         '
+        Me.ReportHeader.Controls.AddRange(New DevExpress.XtraReports.UI.XRControl() {Me.XrLabel1})
         Me.ReportHeader.Height = 25
         Me.ReportHeader.Name = "ReportHeader"
         '
@@ -121,6 +122,7 @@ Partial Class DutyPayableToCentralExcise
         '
         'ReportHeader1
         '
+        Me.ReportHeader1.Controls.AddRange(New DevExpress.XtraReports.UI.XRControl() {Me.XrLabel5, Me.XrLabel4, Me.XrLine1, Me.XrLabel3, Me.XrLabel2, Me.XrLabel9, Me.XrLabel8, Me.XrLabel7, Me.XrLabel6, Me.XrLabel10, Me.XrLabel12, Me.XrLabel11, Me.XrLabel16, Me.XrLabel15, Me.XrLabel14, Me.XrLabel13, Me.XrLabel18, Me.XrLabel17, Me.XrLabel20, Me.XrLabel19, Me.XrLabel21, Me.XrTable1, Me.XrTable2, Me.XrLabel22, Me.XrTable3, Me.XrLabel26, Me.XrLabel25, Me.XrLabel24, Me.XrLabel23, Me.XrLabel27, Me.XrLabel29, Me.XrLabel28, Me.XrLabel30, Me.XrLabel31, Me.XrLabel34, Me.XrLabel33, Me.XrLabel32, Me.XrLabel35, Me.XrLabel37, Me.XrLabel36})
         Me.ReportHeader1.Height = 159
         Me.ReportHeader1.Name = "ReportHeader1"
         '

@@ -92,8 +92,9 @@ Public Class frmMfgJrnlComparision
             ' The sort key is taken by position, so it follows whatever column sits at index 1 of
             ' the table.
             Me.Final = .Columns(1).ColumnName
-            ' Table column 1 is added first, so tree positions run one behind table positions, and
-            ' table column 0 is never added. The three consignment columns come after position 45.
+            ' Table columns 0 to 46 are added in order, so tree positions match table positions. The
+            ' three consignment columns come after position 46.
+            Me.tv.AddColumn(.Columns(0).ColumnName.ToString, "")
             Me.tv.AddColumn(.Columns(1).ColumnName.ToString, "")
             Me.tv.AddColumn(.Columns(2).ColumnName.ToString, "")
             Me.tv.AddColumn(.Columns(3).ColumnName.ToString, "")
@@ -144,8 +145,7 @@ Public Class frmMfgJrnlComparision
             Me.tv.AddColumn(.Columns("CONSIGNED").ColumnName.ToString, " CONSIGNED")
             Me.tv.AddColumn(.Columns("NON-CONSIGNED").ColumnName.ToString, " NON-CONSIGNED")
             ' FieldName here replaces the binding from AddColumn. Each tree position shows the
-            ' named field, not the table column it was created from. Every name assigned below
-            ' must exist in the table.
+            ' named field. Every name assigned below must exist in the table.
             With Me.tv.Columns.Item(3)
                 .FieldName = "CUSTOMER"
                 .Format.FormatType = DevExpress.Utils.FormatType.None

@@ -191,6 +191,24 @@ Public Class ReportsR24MoreTests
         Assert.True(inked > 500, "the page shows no report: " & inked)
     End Sub
 
+    ''' <summary>Duty payable to central excise (a printed report) draws its form's headings, rows and tables below the page's title line in its preview.</summary>
+    <Fact>
+    Public Sub R42DutyPayableToCentralExciseDrawsItsFormInItsPreview()
+        Dim inked As Integer = -1
+        ReportsR24Tests.WithMain(Sub(main)
+                                     ReportsR24Tests.Answer(Of Form)(Sub() OpenGalleryEntry(Of BELMEVEL.UI.ReportForm)(main, Keys.Alt Or Keys.R, "DutyPayableToCentralExcise"),
+                                                                     Sub(box)
+                                                                         Dim page As Control = box.Controls.OfType(Of DevExpress.XtraPrinting.Control.PrintControl)().Single()
+                                                                         Using picture As New Drawing.Bitmap(page.Width, page.Height)
+                                                                             page.DrawToBitmap(picture, New Drawing.Rectangle(0, 0, page.Width, page.Height))
+                                                                             inked = Enumerable.Range(picture.Height \ 4, picture.Height - picture.Height \ 4).Sum(Function(y) Enumerable.Range(0, picture.Width).Count(Function(x) picture.GetPixel(x, y).GetBrightness() < 0.3))
+                                                                         End Using
+                                                                         box.Controls.OfType(Of Button)().Single(Function(b) b.Text = "Close").PerformClick()
+                                                                     End Sub)
+                                 End Sub)
+        Assert.True(inked > 2000, "the page shows no form below its title: " & inked)
+    End Sub
+
     <Fact>
     Public Sub R42ExciseStockRegisterListsTheItemsReceiptsAndIssuesAndF12PicksTheItem()
         ReportsR24Tests.WithMain(Sub(main)
