@@ -64,7 +64,7 @@ Public Class ReportsWithNothingToShowTests
     <Fact>
     Public Sub CstRegisterRefreshedByEnterCanStillBeSaved()
         FromGallery("Cst", Sub(main, report)
-                               GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(report, New Object() {New KeyEventArgs(Keys.Enter)})
+                               PayrollMoreTests.Raise(report, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                                Assert.True(CType(Field(report, "cmdSave"), Control).Enabled)
                            End Sub)
     End Sub
