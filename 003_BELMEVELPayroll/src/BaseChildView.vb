@@ -28,16 +28,16 @@ Public MustInherit Class BaseChildView
 #Region " Constructors "
 
     ''' <summary>
-    ''' Both constructors pass Nothing for both BaseView arguments. The table, key and load
-    ''' arguments are not forwarded.
+    ''' Both constructors pass the owner, table, key and load arguments on to the BaseView
+    ''' constructor of the same arguments.
     ''' </summary>
     Public Sub New(ByVal owner As BaseEntity, ByVal sTableName As String, ByVal sPrimaryKeyFieldName As String, ByVal bLoadAllData As Boolean)
-        MyBase.New(Nothing, Nothing)
+        MyBase.New(owner, sTableName, sPrimaryKeyFieldName, bLoadAllData)
 
     End Sub
 
     Public Sub New(ByVal owner As BaseEntity, ByVal sTableName As String, ByVal sPrimaryKeyFieldName As String)
-        MyBase.New(Nothing, Nothing)
+        MyBase.New(owner, sTableName, sPrimaryKeyFieldName)
 
     End Sub
 

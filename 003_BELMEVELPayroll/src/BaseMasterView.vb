@@ -8,20 +8,19 @@
 
 
     Public Sub New(ByVal sTableName As String, ByVal sPrimaryKeyFieldName As String, ByVal bLoadAllData As Boolean)
-        ' All three constructors reach BaseView through its two-argument constructor, which is
-        ' the only base overload that takes two values. They pass Nothing for both the table
-        ' name and the key field.
-        MyBase.New(Nothing, Nothing)
+        ' Each constructor passes its table name, key field and load flag or filter on to the
+        ' BaseView constructor of the same arguments.
+        MyBase.New(sTableName, sPrimaryKeyFieldName, bLoadAllData)
     End Sub
 
 
     Public Sub New(ByVal sTableName As String, ByVal sPrimaryKeyFieldName As String)
-        MyBase.New(Nothing, Nothing)
+        MyBase.New(sTableName, sPrimaryKeyFieldName)
     End Sub
 
 
     Public Sub New(ByVal sTableName As String, ByVal sPrimaryKeyFieldName As String, ByVal sFilter As String)
-        MyBase.New(Nothing, Nothing)
+        MyBase.New(sTableName, sPrimaryKeyFieldName, sFilter)
     End Sub
 
 

@@ -48,8 +48,9 @@ Friend Class CTimer
         ' Integers are signed, so a negative high part is made unsigned by adding 2^32, e.g. -1
         ' becomes 4294967295.
         If cr < 0 Then cr = cr + 2 ^ 32
-        ' Combined as high * 2^32 + low, e.g. high 1 and low 5 give 4294967301.
-        cr = cr * 2 ^ 32 + largeInt.lowpart
+        ' Combined as high * 2^32 + low, the low part taken unsigned too, e.g. high 1 and low 5
+        ' give 4294967301.
+        cr = cr * 2 ^ 32 + (CLng(largeInt.lowpart) And &HFFFFFFFFL)
         Large2Currency = cr
     End Function
 

@@ -11,6 +11,8 @@ Partial Public Class EmployeeClassRelation
 
         MyBase.New(view)
 
+        m_view = view
+
     End Sub
 
     Public Sub New(ByVal view As EmployeeClassRelationView)

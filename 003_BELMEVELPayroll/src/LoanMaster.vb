@@ -57,7 +57,7 @@ Public Class LoanMaster
         Dim sQry As String
         Dim objMasterData As New DataAccessLayer
 
-        sQry = "UPDATE LoanRepaymentTbl SET Balance = " & Balance & " WHERE ParentID = " & ParentID & " AND RepaymentDate <> " & DateSet.ToDate(RepayDate.Date, True)
+        sQry = "UPDATE LoanRepaymentTbl SET Balance = " & Balance & " WHERE ParentID = " & ParentID & " AND RepaymentDate <> '" & DateSet.ToDate(RepayDate.Date, True) & "'"
 
         objMasterData.addUpdateDel(sQry)
 

@@ -59,7 +59,7 @@ Public Class Attendance
         Dim strSQL As String = ""
 
         strSQL = "SELECT " & _
-                        False & " As BtnColumn, " & _
+                        "CAST(0 AS bit) As BtnColumn, " & _
                         "L.ID As AttendanceID_Main, " & _
                         "L.Dated, " & _
                         "L.EMP_ID, " & _
@@ -73,7 +73,7 @@ Public Class Attendance
                         "E.PRESENT_CLASS_GROUP_DETAILS_ID AS ClassID, " & _
                         "L.LateMark AS LateMark, " & _
                         "L.OTHRS AS OTHRS, " & _
-                         False & " AS Unavailable " & _
+                         "CAST(0 AS bit) AS Unavailable " & _
                         "FROM D_Attendance_Daily L " & _
                         "INNER JOIN " & TBL.Employee.GetTableName & " " & _
                         "E ON L.EMP_ID = E.ID " & _

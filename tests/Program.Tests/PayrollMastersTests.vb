@@ -70,4 +70,19 @@ Public Class PayrollMastersTests
         Assert.Equal("Earned Leave 15.00", shown)
         Assert.Empty(db.Query("HomeCo", "SELECT LeaveID FROM LeaveMaster WHERE LeaveName = 'Earned Leave'").Rows)
     End Sub
+
+    ''' <summary>CTimer over a start and a stop count whose low words lie either side of 2^31: 1000 ticks at 1000 Hz.</summary>
+    <Fact>
+    Public Sub ATimerAcrossTheLowWordsTopBitGivesTheSecondsBetween()
+        Dim t As Type = Type.GetType("BELMEVEL.Payroll.CTimer, BELMEVEL.Payroll", True)
+        Dim timer As Object = Runtime.Serialization.FormatterServices.GetUninitializedObject(t)
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        For Each count In {("m_CounterStart", Integer.MaxValue - 499), ("m_CounterEnd", Integer.MinValue + 500)}
+            Dim large As ValueType = CType(Activator.CreateInstance(t.GetNestedType("LARGE_INTEGER", flags)), ValueType)
+            large.GetType().GetField("lowpart", flags Or Reflection.BindingFlags.Public).SetValue(large, count.Item2)
+            t.GetField(count.Item1, flags).SetValue(timer, large)
+        Next
+        t.GetField("m_crFrequency", flags).SetValue(timer, 1000D)
+        Assert.Equal(1.0, CDbl(t.GetProperty("TimeElapsed").GetValue(timer)))
+    End Sub
 End Class
