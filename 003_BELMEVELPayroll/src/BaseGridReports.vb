@@ -144,13 +144,13 @@ Imports Common.Payroll.Forms
         Dim PeriodID As Integer = CurrentPeriod.CurrentPeriodId()
         Dim IsFinalized As Boolean
         If PeriodID = 0 Then Exit Sub
-        Dim Command As New System.Data.OleDb.OleDbCommand(
-            "select finalised from tbl_payroll_payrollPeriod where periodId = ?")
-        ' OleDb parameters are matched by position, not by name, so this value binds to the single
-        ' "?" in the query.
-        Command.Parameters.AddWithValue("?", PeriodID)
+        Dim Command As New System.Data.SqlClient.SqlCommand(
+            "select finalised from tbl_payroll_payrollPeriod where periodId = @PeriodID", New System.Data.SqlClient.SqlConnection(BELMEVEL.Constants.strConn))
+        Command.Parameters.AddWithValue("@PeriodID", PeriodID)
 
+        Command.Connection.Open()
         IsFinalized = Command.ExecuteScalar
+        Command.Connection.Close()
         If IsFinalized = True Then
             ' cmbViews_SelectedIndexChanged reads this checkbox to decide whether CustomizeExpat
             ' runs.

@@ -119,9 +119,10 @@ Friend Class BaseSmartReport
         strArrFiles = System.IO.Directory.GetFiles(strPath)
         For Each file As String In strArrFiles
             strName = System.IO.Path.GetFileName(file)
-            ' The view name is the second underscore-separated piece of the file name. A file with
-            ' no underscore makes strArr(1) throw, and a repeated name makes DictFiles.Add throw.
-            strArr = strName.Split("_")
+            ' The view name is the second underscore-separated piece of the file name without its
+            ' extension (ShowDesigner adds ".repx" again). A file with no underscore makes strArr(1)
+            ' throw, and a repeated name makes DictFiles.Add throw.
+            strArr = System.IO.Path.GetFileNameWithoutExtension(file).Split("_")
             cboViews.Properties.Items.Add(strArr(1))
             DictFiles.Add(strArr(1), strName)
         Next

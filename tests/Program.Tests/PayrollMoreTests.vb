@@ -271,6 +271,26 @@ Public Class PayrollMoreTests
         Assert.Equal("Paid", chosen.ToString())
     End Sub
 
+    <Fact>
+    Public Sub TheReportWindowsOpenWithTheFinalisedPeriodAndTheSavedViews()
+        db.Execute("HomeCo", "INSERT INTO tbl_payroll_payrollPeriod (PeriodStartDate, PeriodEndDate, finalised) VALUES ('" & Today.AddDays(-1).ToString("yyyy-MM-dd") & "', '" & Today.AddDays(1).ToString("yyyy-MM-dd") & "', 1)")
+        Dim views As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Views")
+        IO.Directory.CreateDirectory(views)
+        IO.File.WriteAllText(IO.Path.Combine(views, "Payment Advice_Monthly.repx"), "")
+        Dim finalised As Boolean, listed As String() = Nothing
+        Try
+            PayrollGalleryTests.InMain(Sub(main)
+                                           finalised = CType(Field(OpenFromGallery(main, "Pay Sheet"), "chkFinalised"), CheckBox).Checked
+                                           listed = CType(Field(OpenFromGallery(main, "Payment Advice"), "cboViews"), DevExpress.XtraEditors.ComboBoxEdit).Properties.Items.Cast(Of Object)().Select(Function(v) v.ToString()).ToArray()
+                                       End Sub)
+        Finally
+            db.Execute("HomeCo", "DELETE FROM tbl_payroll_payrollPeriod")
+            IO.Directory.Delete(views, True)
+        End Try
+        Assert.True(finalised)
+        Assert.Equal({"Monthly"}, listed)
+    End Sub
+
     ''' <summary>Runs control c's protected handler name (as the user's action raises it).</summary>
     Friend Shared Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
         c.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})
