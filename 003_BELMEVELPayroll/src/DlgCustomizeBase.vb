@@ -23,7 +23,7 @@ Friend Class DlgCustomizeBase
         Me.page = page
 
         Me.XtraTabControl1.TabPages.Add(page)
-        Dim tab As DevExpress.XtraTab.XtraTabPage = XtraTabControl1.TabPages(1)     'get the page with gviewfix
+        Dim tab As DevExpress.XtraTab.XtraTabPage = XtraTabControl1.TabPages(0)     'get the designer's filter page
         Me.XtraTabControl1.TabPages.Remove(tab)
         Me.page.Dock = DockStyle.Fill
         Me.Text = "Grid Customization"
@@ -37,7 +37,7 @@ Friend Class DlgCustomizeBase
 
 
         Me.XtraTabControl1.TabPages.Add(page)
-        Dim tab As DevExpress.XtraTab.XtraTabPage = XtraTabControl1.TabPages(1)     'get the page with gviewfix
+        Dim tab As DevExpress.XtraTab.XtraTabPage = XtraTabControl1.TabPages(0)     'get the designer's filter page
         Me.XtraTabControl1.TabPages.Remove(tab)
         page.ChildGridControl = grd
         Me.page.Dock = DockStyle.Fill
