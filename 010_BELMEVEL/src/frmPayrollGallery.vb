@@ -214,11 +214,11 @@ Public Class frmPayrollGallery
     End Sub
 
     ''' <summary>
-    ''' Skipping the base call means Tab, arrow, Enter and Escape keys get no dialog handling on
-    ''' this screen.
+    ''' The base call gives Tab, arrow, Enter and Escape keys their dialog handling on this
+    ''' screen.
     ''' </summary>
     Protected Overrides Function ProcessDialogKey(ByVal keyData As System.Windows.Forms.Keys) As Boolean
-        Return False
+        Return MyBase.ProcessDialogKey(keyData)
     End Function
 
 End Class

@@ -238,7 +238,7 @@ Namespace UI
 #End Region
 
         Protected Overrides Function ProcessDialogKey(ByVal keyData As System.Windows.Forms.Keys) As Boolean
-
+            Return MyBase.ProcessDialogKey(keyData)
         End Function
 
         Private Sub FillOpenedCompaniesList()
