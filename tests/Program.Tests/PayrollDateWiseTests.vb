@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports BELMEVEL.UI
 
-''' <summary>Date-wise attendance, opened from Tools > Payroll as the program opens it.</summary>
+''' <summary>Date-wise attendance and the attendance legends, opened from Tools > Payroll as the program opens them.</summary>
 <Collection("Company")>
 Public Class PayrollDateWiseTests
     Private ReadOnly db As CompanyDatabaseFixture
@@ -41,6 +41,17 @@ Public Class PayrollDateWiseTests
         Assert.Equal("28 28", stored(dev))
         Assert.Equal("28 27", stored(dia))
         Assert.Equal(New Date(2026, 2, 5), CDate(db.Query("HomeCo", "SELECT Dated FROM D_Attendance_Daily WHERE RESULT = 0 AND EMP_ID = " & dia).Rows.Cast(Of DataRow)().Single()(0)))
+    End Sub
+
+    <Fact>
+    Public Sub TheAttendanceLegendsShowEachIconBesideItsTextInsideTheWindow()
+        PayrollGalleryTests.InMain(Sub(main)
+                                       Dim table As TableLayoutPanel = CType(Field(PayrollGalleryTests.OpenFromGallery(main, "Attendance Legends"), "TableLayoutPanel1"), TableLayoutPanel)
+                                       For Each c As Control In table.Controls
+                                           Assert.Equal(If(TypeOf c Is DevExpress.XtraEditors.LabelControl, 1, 0), table.GetPositionFromControl(c).Column)
+                                           Assert.InRange(c.Bottom, 0, table.ClientSize.Height)
+                                       Next
+                                   End Sub)
     End Sub
 
     ''' <summary>Runs control c's protected handler name (as the user's action raises it).</summary>
