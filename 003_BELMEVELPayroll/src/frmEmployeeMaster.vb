@@ -551,7 +551,7 @@ Partial Friend Class frmEmployeeMaster : Inherits MasterBaseNew : Implements IDa
     End Sub
 
     Private Sub ClassGrid_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
-        classGrid_KeyDown(sender, e)
+        MyBase.m_pnlMaster.WhichControlChanged(sender)
     End Sub
 
     Private Sub dtJoiningDate_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtJoiningDate.EnabledChanged

@@ -1,6 +1,6 @@
 Imports BELMEVEL.UI
 
-''' <summary>Payroll masters (Tools > Payroll > Masters): a new entry after Alt+C, or a second new holiday, is added as a new record.</summary>
+''' <summary>Payroll masters (Tools > Payroll > Masters): a new entry after Alt+C, or a second new holiday, is added as a new record; a key in the employee's class grid is taken.</summary>
 <Collection("Company")>
 Public Class PayrollCreateNewTests
     Private ReadOnly db As CompanyDatabaseFixture
@@ -66,5 +66,15 @@ Public Class PayrollCreateNewTests
                                        f.Close()
                                    End Sub)
         Assert.Equal(2, db.Query("HomeCo", "SELECT m.ID FROM HolidayDetl d JOIN HolidayMaster m ON m.ID = d.HolidayMasterID WHERE m.Description IN ('Gandhi Jayanti', 'State Day')").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub AKeyInTheEmployeesClassGridIsTaken()
+        PayrollGalleryTests.InMain(Sub(main)
+                                       Dim f As Form = PayrollGalleryTests.OpenFromGallery(main, "Masters", "Employee")
+                                       Dim grid As Control = CType(Field(f, "classGrid"), Control)
+                                       PayrollMoreTests.Raise(grid, "OnKeyDown", New KeyEventArgs(Keys.Down))
+                                       Assert.Same(grid, CType(Field(f, "m_pnlMaster"), BELMEVEL.MasterPanel).ChangedControl)
+                                   End Sub)
     End Sub
 End Class
