@@ -45,6 +45,12 @@ Public Class ClientSettingsDataset
         If (Me.DetermineSchemaSerializationMode(info, context) = Global.System.Data.SchemaSerializationMode.IncludeSchema) Then
             Dim ds As Global.System.Data.DataSet = New Global.System.Data.DataSet()
             ds.ReadXmlSchema(New Global.System.Xml.XmlTextReader(New Global.System.IO.StringReader(strSchema)))
+            If (Not (ds.Tables("ClientMachineKeySettings")) Is Nothing) Then
+                MyBase.Tables.Add(New ClientMachineKeySettingsDataTable(ds.Tables("ClientMachineKeySettings")))
+            End If
+            If (Not (ds.Tables("ClientSettings")) Is Nothing) Then
+                MyBase.Tables.Add(New ClientSettingsDataTable(ds.Tables("ClientSettings")))
+            End If
             Me.DataSetName = ds.DataSetName
             Me.Prefix = ds.Prefix
             Me.Namespace = ds.Namespace
@@ -139,6 +145,12 @@ Public Class ClientSettingsDataset
             Me.Reset
             Dim ds As Global.System.Data.DataSet = New Global.System.Data.DataSet()
             ds.ReadXml(reader)
+            If (Not (ds.Tables("ClientMachineKeySettings")) Is Nothing) Then
+                MyBase.Tables.Add(New ClientMachineKeySettingsDataTable(ds.Tables("ClientMachineKeySettings")))
+            End If
+            If (Not (ds.Tables("ClientSettings")) Is Nothing) Then
+                MyBase.Tables.Add(New ClientSettingsDataTable(ds.Tables("ClientSettings")))
+            End If
             Me.DataSetName = ds.DataSetName
             Me.Prefix = ds.Prefix
             Me.Namespace = ds.Namespace

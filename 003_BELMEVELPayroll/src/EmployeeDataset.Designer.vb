@@ -40,6 +40,9 @@ Public Class EmployeeDataset
         If (Me.DetermineSchemaSerializationMode(info, context) = Global.System.Data.SchemaSerializationMode.IncludeSchema) Then
             Dim ds As Global.System.Data.DataSet = New Global.System.Data.DataSet()
             ds.ReadXmlSchema(New Global.System.Xml.XmlTextReader(New Global.System.IO.StringReader(strSchema)))
+            If (Not (ds.Tables("PayRoll_EmployeeMasterTable")) Is Nothing) Then
+                MyBase.Tables.Add(New PayRoll_EmployeeMasterTableDataTable(ds.Tables("PayRoll_EmployeeMasterTable")))
+            End If
             Me.DataSetName = ds.DataSetName
             Me.Prefix = ds.Prefix
             Me.Namespace = ds.Namespace
@@ -125,6 +128,9 @@ Public Class EmployeeDataset
             Me.Reset
             Dim ds As Global.System.Data.DataSet = New Global.System.Data.DataSet()
             ds.ReadXml(reader)
+            If (Not (ds.Tables("PayRoll_EmployeeMasterTable")) Is Nothing) Then
+                MyBase.Tables.Add(New PayRoll_EmployeeMasterTableDataTable(ds.Tables("PayRoll_EmployeeMasterTable")))
+            End If
             Me.DataSetName = ds.DataSetName
             Me.Prefix = ds.Prefix
             Me.Namespace = ds.Namespace

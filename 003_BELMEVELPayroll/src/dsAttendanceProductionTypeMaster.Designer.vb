@@ -33,7 +33,7 @@ Public Class dsAttendanceProductionTypeMaster
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
-        MyBase.New
+        MyBase.New(info, context, false)
         If (Me.IsBinarySerialized(info, context) = true) Then
             Me.InitVars(false)
             Dim schemaChangedHandler1 As Global.System.ComponentModel.CollectionChangeEventHandler = AddressOf Me.SchemaChanged
@@ -45,6 +45,12 @@ Public Class dsAttendanceProductionTypeMaster
         If (Me.DetermineSchemaSerializationMode(info, context) = Global.System.Data.SchemaSerializationMode.IncludeSchema) Then
             Dim ds As Global.System.Data.DataSet = New Global.System.Data.DataSet()
             ds.ReadXmlSchema(New Global.System.Xml.XmlTextReader(New Global.System.IO.StringReader(strSchema)))
+            If (Not (ds.Tables("PayRoll_AttendanceProductionTypeMaster")) Is Nothing) Then
+                MyBase.Tables.Add(New PayRoll_AttendanceProductionTypeMasterDataTable(ds.Tables("PayRoll_AttendanceProductionTypeMaster")))
+            End If
+            If (Not (ds.Tables("PayRoll_UnitsMaster")) Is Nothing) Then
+                MyBase.Tables.Add(New PayRoll_UnitsMasterDataTable(ds.Tables("PayRoll_UnitsMaster")))
+            End If
             Me.DataSetName = ds.DataSetName
             Me.Prefix = ds.Prefix
             Me.Namespace = ds.Namespace
@@ -139,6 +145,12 @@ Public Class dsAttendanceProductionTypeMaster
             Me.Reset
             Dim ds As Global.System.Data.DataSet = New Global.System.Data.DataSet()
             ds.ReadXml(reader)
+            If (Not (ds.Tables("PayRoll_AttendanceProductionTypeMaster")) Is Nothing) Then
+                MyBase.Tables.Add(New PayRoll_AttendanceProductionTypeMasterDataTable(ds.Tables("PayRoll_AttendanceProductionTypeMaster")))
+            End If
+            If (Not (ds.Tables("PayRoll_UnitsMaster")) Is Nothing) Then
+                MyBase.Tables.Add(New PayRoll_UnitsMasterDataTable(ds.Tables("PayRoll_UnitsMaster")))
+            End If
             Me.DataSetName = ds.DataSetName
             Me.Prefix = ds.Prefix
             Me.Namespace = ds.Namespace
@@ -278,6 +290,7 @@ Public Class dsAttendanceProductionTypeMaster
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
+            Me.InitVars
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
@@ -554,6 +567,7 @@ Public Class dsAttendanceProductionTypeMaster
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
+            Me.InitVars
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
