@@ -46,4 +46,12 @@ Public Class DataSyncMenuTests
             listener.Close()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub ClientSettingsKeepTheirRowsThroughSerialization()
+        ' The XML form carries the schema; read back through the binary formatter and the XML serializer.
+        Dim settings As BELMEVEL.DataSync.ClientSettingsDataset = PayrollTests.Filled(New BELMEVEL.DataSync.ClientSettingsDataset)
+        Assert.Equal(PayrollTests.Rows(settings), PayrollTests.Rows(PayrollTests.RoundTrip(settings)))
+        Assert.Equal(PayrollTests.Rows(settings), PayrollTests.Rows(PayrollTests.XmlRoundTrip(settings)))
+    End Sub
 End Class
