@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports BELMEVEL.UI
 
 ''' <summary>Date-wise attendance and the attendance legends, opened from Tools > Payroll as the program opens them.</summary>
@@ -27,11 +26,11 @@ Public Class PayrollDateWiseTests
             Dim f As Form = PayrollGalleryTests.OpenFromGallery(main, "Date-wise Attendance")
             Dim month As DateTimePicker = CType(Field(f, "dtMonthYear"), DateTimePicker)
             month.Value = New Date(2026, 2, 1)
-            Raise(month, "OnValidating", New ComponentModel.CancelEventArgs())
+            PayrollMoreTests.Raise(month, "OnValidating", New ComponentModel.CancelEventArgs())
             Dim days As DataTable = CType(CType(Field(f, "grd"), DevExpress.XtraGrid.GridControl).DataSource, DataTable)
             days.Select("ParentID = '" & dia & "' AND Parameter = 'Work Days '")(4)("Absent") = True
             Dim save As LinkLabel = CType(Field(f, "NavBarControl1"), Control).Controls.OfType(Of LinkLabel)().First(Function(l) l.Text = "Save")
-            Raise(save, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(save.Links(0)))
+            PayrollMoreTests.Raise(save, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(save.Links(0)))
         Finally
             yes.Dispose()
             main.Hide()
@@ -52,10 +51,5 @@ Public Class PayrollDateWiseTests
                                            Assert.InRange(c.Bottom, 0, table.ClientSize.Height)
                                        Next
                                    End Sub)
-    End Sub
-
-    ''' <summary>Runs control c's protected handler name (as the user's action raises it).</summary>
-    Private Shared Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
-        c.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {e})
     End Sub
 End Class

@@ -176,38 +176,37 @@ Public Class ReportsR24MoreTests
     ''' <summary>R42 duty payable (a printed report) shows its page in its preview, with the report's heading drawn, and the preview's own Close ends it.</summary>
     <Fact>
     Public Sub R42DutyPayableShowsItsPageInAPreviewThatClosesFromItself()
-        Dim inked As Integer = -1
-        ReportsR24Tests.WithMain(Sub(main)
-                                     ReportsR24Tests.Answer(Of Form)(Sub() OpenGalleryEntry(Of BELMEVEL.UI.ReportForm)(main, Keys.Alt Or Keys.R, "DutyPayableReport"),
-                                                                     Sub(box)
-                                                                         Dim page As Control = box.Controls.OfType(Of DevExpress.XtraPrinting.Control.PrintControl)().Single()
-                                                                         Using picture As New Drawing.Bitmap(page.Width, page.Height)
-                                                                             page.DrawToBitmap(picture, New Drawing.Rectangle(0, 0, page.Width, page.Height))
-                                                                             inked = Enumerable.Range(0, picture.Height \ 2).Sum(Function(y) Enumerable.Range(0, picture.Width).Count(Function(x) picture.GetPixel(x, y).GetBrightness() < 0.3))
-                                                                         End Using
-                                                                         box.Controls.OfType(Of Button)().Single(Function(b) b.Text = "Close").PerformClick()
-                                                                     End Sub)
-                                 End Sub)
+        Dim inked As Integer = InkedInPreview("DutyPayableReport", 0, 2)
         Assert.True(inked > 500, "the page shows no report: " & inked)
     End Sub
 
     ''' <summary>Duty payable to central excise (a printed report) draws its form's headings, rows and tables below the page's title line in its preview.</summary>
     <Fact>
     Public Sub R42DutyPayableToCentralExciseDrawsItsFormInItsPreview()
+        Dim inked As Integer = InkedInPreview("DutyPayableToCentralExcise", 1, 4)
+        Assert.True(inked > 2000, "the page shows no form below its title: " & inked)
+    End Sub
+
+    ''' <summary>
+    ''' Opens the printed report entry from the gallery, counts the dark pixels of its preview page from
+    ''' quarter fromQuarter to quarter toQuarter of the page's height, and ends it by the preview's own Close.
+    ''' </summary>
+    Private Shared Function InkedInPreview(ByVal entry As String, ByVal fromQuarter As Integer, ByVal toQuarter As Integer) As Integer
         Dim inked As Integer = -1
         ReportsR24Tests.WithMain(Sub(main)
-                                     ReportsR24Tests.Answer(Of Form)(Sub() OpenGalleryEntry(Of BELMEVEL.UI.ReportForm)(main, Keys.Alt Or Keys.R, "DutyPayableToCentralExcise"),
+                                     ReportsR24Tests.Answer(Of Form)(Sub() OpenGalleryEntry(Of BELMEVEL.UI.ReportForm)(main, Keys.Alt Or Keys.R, entry),
                                                                      Sub(box)
                                                                          Dim page As Control = box.Controls.OfType(Of DevExpress.XtraPrinting.Control.PrintControl)().Single()
                                                                          Using picture As New Drawing.Bitmap(page.Width, page.Height)
                                                                              page.DrawToBitmap(picture, New Drawing.Rectangle(0, 0, page.Width, page.Height))
-                                                                             inked = Enumerable.Range(picture.Height \ 4, picture.Height - picture.Height \ 4).Sum(Function(y) Enumerable.Range(0, picture.Width).Count(Function(x) picture.GetPixel(x, y).GetBrightness() < 0.3))
+                                                                             Dim top As Integer = picture.Height * fromQuarter \ 4
+                                                                             inked = Enumerable.Range(top, picture.Height * toQuarter \ 4 - top).Sum(Function(y) Enumerable.Range(0, picture.Width).Count(Function(x) picture.GetPixel(x, y).GetBrightness() < 0.3))
                                                                          End Using
                                                                          box.Controls.OfType(Of Button)().Single(Function(b) b.Text = "Close").PerformClick()
                                                                      End Sub)
                                  End Sub)
-        Assert.True(inked > 2000, "the page shows no form below its title: " & inked)
-    End Sub
+        Return inked
+    End Function
 
     <Fact>
     Public Sub R42ExciseStockRegisterListsTheItemsReceiptsAndIssuesAndF12PicksTheItem()
