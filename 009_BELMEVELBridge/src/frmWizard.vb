@@ -32,7 +32,6 @@ Partial Public Class frmWizard
         ' When bConvertIntoMulti is set, BridgeSetup.exe is started before the wizard goes away.
         If bConvertIntoMulti = True Then
             Shell(IO.Path.Combine(Globals.AppDirectory, "BridgeSetup.exe"), AppWinStyle.NormalFocus)
-            Me.Close()
         End If
 
         ' WorkingDirectory is joined by plain concatenation here, so it must end with a backslash.
