@@ -610,7 +610,7 @@ Public Class UpdateSQLDatabase
                 rsClosingBlvc.Open(sSql, cnTarget, ADODB.CursorTypeEnum.adOpenDynamic)
 
                 'Debit Amount calculation after the given date considering The Credit Balance ..!
-                If Not rsClosingBlvc.RecordCount <> 0 Then
+                If rsClosingBlvc.RecordCount <> 0 Then
                     sngDebitBalance = IIf(IsDBNull(rsClosingBlvc.Fields.Item("DebitBalance").Value), 0, rsClosingBlvc.Fields.Item("DebitBalance").Value)
                     sgnCreditBalance = IIf(IsDBNull(rsClosingBlvc.Fields.Item("CreditBalance").Value), 0, rsClosingBlvc.Fields.Item("CreditBalance").Value)
                     sngClosingBalance = sngOpeningBalance + sngDebitBalance - sgnCreditBalance

@@ -41,7 +41,8 @@ Public Class CopyTable
         Dim sSql As String
         ' Any ] in the name is doubled so it stays inside the brackets: a]b becomes [a]]b]. SELECT
         ' INTO creates the target table, so a table with that name must not already exist there.
-        sSql = "SELECT * INTO [" + Replace(tableName, "]", "]]") + "] FROM [" + Replace(tableName, "]", "]]") + "]"
+        ' The rows are read from the source database on the same server ([source]..[table]).
+        sSql = "SELECT * INTO [" + Replace(tableName, "]", "]]") + "] FROM [" + Replace(SourceConnection.Database, "]", "]]") + "]..[" + Replace(tableName, "]", "]]") + "]"
         ' adExecuteNoRecords tells ADO not to build a recordset for the result.
         DestinationConnection.Execute(sSql, , ADODB.ExecuteOptionEnum.adExecuteNoRecords)
 

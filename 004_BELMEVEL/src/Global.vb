@@ -100,8 +100,8 @@ Public Module [Global]
     End Function
 
     ''' <summary>
-    ''' CR and LF are removed outright, not turned into spaces, so a word at the end of one line
-    ''' joins the first word of the next.
+    ''' CR and LF become spaces, so a word at the end of one line stays apart from the first word
+    ''' of the next.
     ''' </summary>
     Public Function CleanUpQuery(ByVal query As String) As String
 
@@ -110,11 +110,11 @@ Public Module [Global]
 
         'carriage return
         regex = New System.Text.RegularExpressions.Regex(ControlChars.Cr)
-        query2 = regex.Replace(query2, "")
+        query2 = regex.Replace(query2, " ")
 
         'line feed
         regex = New System.Text.RegularExpressions.Regex(ControlChars.Lf)
-        query2 = regex.Replace(query2, "")
+        query2 = regex.Replace(query2, " ")
 
         'extra whitespace
         regex = New System.Text.RegularExpressions.Regex("\s\s")

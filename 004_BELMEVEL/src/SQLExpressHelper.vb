@@ -66,8 +66,12 @@ Public Class SQLExpressHelper
         Dim rs As New Smo.Restore
         With SqlServerSelection
             rs.Database = newDatabaseName
-            rs.RelocateFiles.Add(New Smo.RelocateFile(newDatabaseName, filename))
             rs.Devices.AddDevice(filename, Smo.DeviceType.File)
+            ' Each file of the backup goes to newDatabaseName_Data.mdf or _Log.ldf (the names
+            ' AttachDatabase reads) in the folder its database had.
+            For Each f As DataRow In rs.ReadFileList(SqlServerSelection).Rows
+                rs.RelocateFiles.Add(New Smo.RelocateFile(f("LogicalName"), IO.Path.Combine(IO.Path.GetDirectoryName(f("PhysicalName")), newDatabaseName & IIf(f("Type") = "L", "_Log.ldf", "_Data.mdf"))))
+            Next
             rs.Action = Smo.RestoreActionType.Database
             ' An existing database with the same name is overwritten.
             rs.ReplaceDatabase = True

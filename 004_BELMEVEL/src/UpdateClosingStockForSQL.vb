@@ -43,14 +43,15 @@ Public Class UpdateClosingStockForSQL
                 Dim sSql As String
 
                 ' Inserts one row per inventory line whose voucher has an accounts line for
-                ' LedgerNo, matched on COMP_VOUCHERNUMBER. Nothing excludes lines already copied,
-                ' so a second run inserts them again.
+                ' LedgerNo, matched on COMP_VOUCHERNUMBER. A line already copied for that ledger
+                ' is left out, so a second run adds only new lines.
                 sSql = "INSERT INTO XQRT_SQL_INVENTORY ( SQL_TRNINVENTORY_MNUMBER, ITEMNAME, VOUCHERTYPENO, VOUCHERNO, VOUCHERDATE, VOUCHERTYPEABBR, VOUCHERTYPEID ,QTY, RATE, AMOUNT, MRPRATE )" & _
                 "SELECT SQL_TRNINVENTORY.MNUMBER,    SQL_TRNACCOUNTS.LEDGER, SQL_TRNACCOUNTS.VOUCHERTYPENO, SQL_TRNACCOUNTS.VOUCHERNO, SQL_TRNACCOUNTS.VOUCHERDATE, SQL_TRNACCOUNTS.VOUCHERTYPEABBR, SQL_TRNACCOUNTS.VOUCHERTYPEID," & _
                 " SQL_TRNINVENTORY.NUMBER01, SQL_TRNINVENTORY.ITEMRATE, SQL_TRNINVENTORY.ITEMAMOUNT, SQL_TRNINVENTORY.ITEMPRIMARYMRP" & _
                 " FROM SQL_TRNINVENTORY,SQL_TRNACCOUNTS" & _
                 " WHERE" & _
                 " SQL_TRNINVENTORY.COMP_VOUCHERNUMBER = SQL_TRNACCOUNTS.COMP_VOUCHERNUMBER  And " & _
+                " Not Exists (SELECT * FROM XQRT_SQL_INVENTORY X WHERE X.SQL_TRNINVENTORY_MNUMBER = SQL_TRNINVENTORY.MNUMBER And X.ITEMNAME = SQL_TRNACCOUNTS.LEDGER) And " & _
                 " SQL_TRNACCOUNTS.LEDGER_MNO = " & LedgerNo
 
                 cnTarget.Execute(sSql, , ADODB.ExecuteOptionEnum.adExecuteNoRecords)

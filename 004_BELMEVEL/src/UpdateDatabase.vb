@@ -346,11 +346,11 @@ Public Class UpdateDatabase
 
         'Add columns to tTarget collection.
         For i = 0 To tblTarget.Columns.Count - 1
-            tTarget.Fields.Add(LoopForField(tblTarget.Columns(i), tblSource.Columns(i), tblTarget.Columns(i).Properties("Primary Key").Value))
+            tTarget.Fields.Add(LoopForField(tblTarget.Columns(i), tblSource.Columns(i), tblTarget.Columns(i).Properties("Primary Key").Value)(1))
         Next
 
         For i = 0 To tblSource.Columns.Count - 1
-            tSource.Fields.Add(LoopForFieldsWithTable(tblSource.Columns(i), tblSource))
+            tSource.Fields.Add(LoopForFieldsWithTable(tblSource.Columns(i), tblSource)(1))
         Next
 
         ' The comparison is on the full generated text, so name, order, type, size and key or null

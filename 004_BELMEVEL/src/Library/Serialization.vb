@@ -28,28 +28,50 @@ Namespace Library
             End Using
         End Function
         ''' <summary>
-        ''' The serializer is bound to Object, not to the type that was written.
-        ''' DeserializeXMLString takes the type explicitly.
+        ''' The serializer is bound to the type that was written, the loaded class named by the
+        ''' root element (see RootType). DeserializeXMLString takes the type explicitly.
         ''' </summary>
         Public Function Deserialize(ByVal fileName As String) As Object
             Dim result As Object
 
             ' FileMode.Open throws if the file does not exist.
             Using stream As New FileStream(fileName, FileMode.Open)
-                Dim deserializer As New XmlSerializer(GetType(Object))
-                result = deserializer.Deserialize(stream)
+                Dim content As Xml.XmlReader = Xml.XmlReader.Create(stream)
+                Dim deserializer As New XmlSerializer(RootType(content))
+                result = deserializer.Deserialize(content)
             End Using
             Return result
         End Function
         Public Function DeserializeString(ByVal s As String) As Object
             Dim result As Object
 
-            Dim deserializer As New XmlSerializer(GetType(Object))
             Using reader As TextReader = New StringReader(s)
-                result = deserializer.Deserialize(reader)
+                Dim content As Xml.XmlReader = Xml.XmlReader.Create(reader)
+                Dim deserializer As New XmlSerializer(RootType(content))
+                result = deserializer.Deserialize(content)
             End Using
 
             Return result
+        End Function
+        ''' <summary>
+        ''' The public class that Serialize wrote at the reader's root: the one of the root
+        ''' element's name, among the loaded assemblies, whose serializer reads that root.
+        ''' </summary>
+        Private Shared Function RootType(ByVal content As Xml.XmlReader) As Type
+            content.MoveToContent()
+            For Each a As Reflection.Assembly In AppDomain.CurrentDomain.GetAssemblies()
+                If a.IsDynamic Then Continue For
+                For Each t As Type In a.GetExportedTypes()
+                    ' A class of that name that XmlSerializer cannot take is passed over.
+                    If t.Name = content.LocalName Then
+                        Try
+                            If New XmlSerializer(t).CanDeserialize(content) Then Return t
+                        Catch ex As InvalidOperationException
+                        End Try
+                    End If
+                Next
+            Next
+            Return GetType(Object)
         End Function
         ''' <summary>
         ''' t must match the root type of the XML, or Deserialize throws InvalidOperationException.

@@ -1,6 +1,8 @@
 // Stand-in for Microsoft.SqlServer.Management.Smo.Restore (SMO): RESTORE DATABASE from the
-// device file, moving files as RelocateFiles says.
+// device file, moving files as RelocateFiles says; the backup's file list from RESTORE
+// FILELISTONLY (the database stand-in keeps no logical files and lists none).
 using System.Collections.Generic;
+using System.Data;
 using System.Data.SqlClient;
 using System.Text;
 
@@ -13,6 +15,19 @@ namespace Microsoft.SqlServer.Management.Smo
         public RestoreActionType Action { get; set; }
         public bool ReplaceDatabase { get; set; }
         public List<RelocateFile> RelocateFiles { get; private set; }
+
+        /// <summary>The files the backup holds: LogicalName, PhysicalName and Type (D data, L log).</summary>
+        public DataTable ReadFileList(Server srv)
+        {
+            var table = new DataTable();
+            using (var cn = new SqlConnection(srv.ConnectionContext.ConnectionString))
+            using (var cmd = new SqlCommand("RESTORE FILELISTONLY FROM DISK = @file", cn))
+            {
+                cmd.Parameters.AddWithValue("@file", Devices[0]);
+                new SqlDataAdapter(cmd).Fill(table);
+            }
+            return table;
+        }
 
         public void SqlRestore(Server srv)
         {
