@@ -122,7 +122,7 @@ Public Class GridPrintAtLocDocument
 
         If bPageNo Then
 
-            Dim pageText As String = "Page " + Me.PageNumber.ToString + " of " + Me.GridControlBase.RowCount.ToString
+            Dim pageText As String = "Page " + Me.PageNumber.ToString + " of " + Me.TotalPageCount.ToString
 
             Dim measure As SizeF = e.Graphics.MeasureString(pageText, newFont, New System.Drawing.SizeF(e.MarginBounds.Width, e.MarginBounds.Top + 2), format)
 

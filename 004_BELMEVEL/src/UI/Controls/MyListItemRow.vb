@@ -335,12 +335,12 @@ Public Class MyListItemRow
         If HasFocus Then
             e.Graphics.FillRectangle(Brushes.Black, rect)
             ' The text wraps and is clipped to the row rectangle.
-            e.Graphics.DrawString(CType(Owner.Items(Owner.Items.IndexOf(Me)), IRow).Tooltip, New Font("Arial", 10, FontStyle.Bold), Brushes.White, rect)
+            e.Graphics.DrawString(Title, New Font("Arial", 10, FontStyle.Bold), Brushes.White, rect)
 
         Else
             'Draw background of row
             e.Graphics.FillRectangle(Brushes.Black, rect)
-            e.Graphics.DrawString(CType(Owner.Items(Owner.Items.IndexOf(Me)), IRow).Tooltip, New Font("Arial", 10, FontStyle.Bold), Brushes.White, rect)
+            e.Graphics.DrawString(Title, New Font("Arial", 10, FontStyle.Bold), Brushes.White, rect)
 
         End If
 

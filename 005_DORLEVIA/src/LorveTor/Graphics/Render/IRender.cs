@@ -224,11 +224,10 @@ namespace LorveTor.Graphics.Render
             while (temp.IndexOf("&#") + 1 > 0)
             {
                 int t1 = temp.IndexOf("&#");
-                // Exactly eight characters are taken from "&#". After "&#" and ";" are removed,
-                // the rest must parse as a decimal int, so "&#00169;" yields character code 169.
-                // Fewer than eight remaining characters, or a non-number, throws.
-                string HexCode = temp.Substring(t1, 8);
-                // character codes are always 6 digits
+                // The entity runs from "&#" to the next ";". After "&#" and ";" are removed, the
+                // rest must parse as a decimal int, so "&#169;" and "&#00169;" yield character
+                // code 169. An entity with no ";" after it, or a non-number, throws.
+                string HexCode = temp.Substring(t1, temp.IndexOf(";", t1) - t1 + 1);
                 string charCode = HexCode.Replace("&#", "");
                 charCode = charCode.Replace(";", "");
                 string chr = ((char)int.Parse(charCode)).ToString();
