@@ -213,6 +213,7 @@ Partial Class frmPayrollFeatures
         '
         'XtraTabPage2
         '
+        Me.XtraTabPage2.Controls.Add(Me.cmdTimeFormat)
         Me.XtraTabPage2.Controls.Add(Me.dtStartTime)
         Me.XtraTabPage2.Controls.Add(Me.Label7)
         Me.XtraTabPage2.Controls.Add(Me.Label6)
@@ -390,10 +391,12 @@ Partial Class frmPayrollFeatures
         '
         'cmdTimeFormat
         '
-        Me.cmdTimeFormat.Location = New System.Drawing.Point(0, 0)
+        Me.cmdTimeFormat.Location = New System.Drawing.Point(272, 37)
         Me.cmdTimeFormat.Name = "cmdTimeFormat"
-        Me.cmdTimeFormat.Size = New System.Drawing.Size(121, 21)
-        Me.cmdTimeFormat.TabIndex = 0
+        Me.cmdTimeFormat.Properties.Items.AddRange(New Object() {"12 Hours", "24 Hours"})
+        Me.cmdTimeFormat.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmdTimeFormat.Size = New System.Drawing.Size(99, 21)
+        Me.cmdTimeFormat.TabIndex = 25
         Me.cmdTimeFormat.ToolTip = Nothing
         '
         'frmPayrollFeatures

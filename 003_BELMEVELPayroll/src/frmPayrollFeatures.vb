@@ -20,11 +20,13 @@ Public Class frmPayrollFeatures
 #Region " Form Events "
 
     ''' <summary>
-    ''' Closing is always cancelled and turned into a hide, so the same instance survives and is
-    ''' reused when shown again.
+    ''' A close by the user is cancelled and turned into a hide, so the same instance survives and
+    ''' is reused when shown again. Any other close (application exit, the main window or the owner
+    ''' closing, Windows shutdown) goes ahead.
     ''' </summary>
     Private Sub frmPayrollFeatures_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Try
+            If e.CloseReason <> System.Windows.Forms.CloseReason.UserClosing Then Return
             e.Cancel = True
             btnCancel_Click(Nothing, Nothing)
         Finally

@@ -9,18 +9,18 @@
 
 
     Public Sub New(ByVal sTableName As String, ByVal sPrimaryKeyFieldName As String, ByVal bLoadAllData As Boolean)
-        MyBase.New(Nothing, Nothing)
+        MyBase.New(sTableName, sPrimaryKeyFieldName, bLoadAllData)
 
     End Sub
 
     Public Sub New(ByVal sTableName As String, ByVal sPrimaryKeyFieldName As String)
-        MyBase.New(Nothing, Nothing)
+        MyBase.New(sTableName, sPrimaryKeyFieldName)
 
 
     End Sub
 
     Public Sub New(ByVal sTableName As String, ByVal sPrimaryKeyFieldName As String, ByVal sFilter As String)
-        MyBase.New(Nothing, Nothing)
+        MyBase.New(sTableName, sPrimaryKeyFieldName, sFilter)
 
 
     End Sub

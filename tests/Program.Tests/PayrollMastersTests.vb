@@ -85,4 +85,28 @@ Public Class PayrollMastersTests
         t.GetField("m_crFrequency", flags).SetValue(timer, 1000D)
         Assert.Equal(1.0, CDbl(t.GetProperty("TimeElapsed").GetValue(timer)))
     End Sub
+
+    ''' <summary>Payroll Settings: the time format chosen on the Pay Slip Settings tab is saved and shown again; the
+    ''' close box only hides the window, a close as the program exits goes ahead.</summary>
+    <Fact>
+    Public Sub PayrollSettingsKeepTheTimeFormatChosenAndCloseWithTheProgram()
+        Dim shown As String = Nothing
+        Dim onCloseBox As New FormClosingEventArgs(CloseReason.UserClosing, False), onExit As New FormClosingEventArgs(CloseReason.ApplicationExitCall, False)
+        PayrollGalleryTests.InMain(Sub(main)
+                                       Dim f As Form = PayrollGalleryTests.OpenFromGallery(main, "Payroll Settings")
+                                       Dim format As ComboBox = CType(Field(f, "cmdTimeFormat"), ComboBox)
+                                       Assert.Same(Field(f, "XtraTabPage2"), format.Parent)
+                                       format.SelectedIndex = format.FindStringExact("24 Hours")
+                                       CType(Field(f, "txtCompanyName"), Control).Text = "Time Co"
+                                       CType(Field(f, "btnOK"), Button).PerformClick()
+                                       f = PayrollGalleryTests.OpenFromGallery(main, "Payroll Settings")
+                                       shown = CType(Field(f, "cmdTimeFormat"), ComboBox).Text
+                                       PayrollMoreTests.Raise(f, "OnFormClosing", onCloseBox)
+                                       PayrollMoreTests.Raise(f, "OnFormClosing", onExit)
+                                   End Sub)
+        Assert.Equal("24 Hours", shown)
+        Assert.Equal("24 Hours", CStr(db.Query("HomeCo", "SELECT fldTimeFormat FROM tblPayrollFeatures WHERE fldCompanyName = 'Time Co'").Rows(0)(0)))
+        Assert.True(onCloseBox.Cancel)
+        Assert.False(onExit.Cancel)
+    End Sub
 End Class
