@@ -223,20 +223,20 @@ namespace BELMEVEL.UI
                     PropertyInfo property = type.GetProperty(s, bindingAttr);
                     if (property != null)
                     {
-                        object obj2 = property.GetValue(o, null);
-                        if (obj2 != null)
+                        object propertyValue = property.GetValue(o, null);
+                        if (propertyValue != null)
                         {
-                            text = obj2.ToString();
+                            text = propertyValue.ToString();
                         }
                         return text;
                     }
                     FieldInfo field = type.GetField(s, bindingAttr);
                     if (field != null)
                     {
-                        object obj3 = field.GetValue(o);
-                        if (obj3 != null)
+                        object fieldValue = field.GetValue(o);
+                        if (fieldValue != null)
                         {
-                            text = obj3.ToString();
+                            text = fieldValue.ToString();
                             return text;
                         }
                     }
@@ -263,21 +263,17 @@ namespace BELMEVEL.UI
         /// </summary>
         private int GetPreferredHeight()
         {
-            int num = this.GetPreferredButtonHeight();
-            num += 0;
-            int num2 = 0;
-            Rectangle rectangle = new Rectangle(0, 0, base.Width - 1, num2);
-            Rectangle rectangle2 = this.RectangleToScreen(rectangle);
-            Rectangle r = rectangle2;
+            int buttonHeight = this.GetPreferredButtonHeight();
+            Rectangle r = this.RectangleToScreen(new Rectangle(0, 0, base.Width - 1, 0));
             Size size = TextRenderer.MeasureText("Some String", this.Font);
             // This is the height of one measured text line plus margins and a border, multiplied
             // by the number of display lines.
-            int num3 = (((size.Height - 1) + base.Margin.Top) + base.Margin.Bottom + SystemInformation.BorderSize.Height) * this.m_numDisplayLines;
-            r.Height = Math.Max(((this.m_dropDown.ItemHeight * this.m_maxDropDownItems) + 0) - 1, num3 + 4);
-            Rectangle rectangle4 = Screen.FromControl(this).WorkingArea;
-            if ((r.Bottom <= rectangle4.Bottom) || ((r.Y - r.Height) < rectangle4.Y))
+            int linesHeight = (((size.Height - 1) + base.Margin.Top) + base.Margin.Bottom + SystemInformation.BorderSize.Height) * this.m_numDisplayLines;
+            r.Height = Math.Max(((this.m_dropDown.ItemHeight * this.m_maxDropDownItems) + 0) - 1, linesHeight + 4);
+            Rectangle workingArea = Screen.FromControl(this).WorkingArea;
+            if ((r.Bottom <= workingArea.Bottom) || ((r.Y - r.Height) < workingArea.Y))
             {
-                return num;
+                return buttonHeight;
             }
             return this.m_height;
         }
@@ -487,11 +483,11 @@ namespace BELMEVEL.UI
         private void OnDropDown_MeasureItem(object sender, MeasureItemEventArgs e)
         {
             string displayMemberText = this.GetDisplayMemberText(0, this.DropDown.Items[e.Index]);
-            SizeF ef = e.Graphics.MeasureString(displayMemberText, this.Font, this.Width);
-            int num = ((int)ef.Height) + (this.Margin.Size.Height * 2);
-            if (num > e.ItemHeight)
+            SizeF textSize = e.Graphics.MeasureString(displayMemberText, this.Font, this.Width);
+            int itemHeight = ((int)textSize.Height) + (this.Margin.Size.Height * 2);
+            if (itemHeight > e.ItemHeight)
             {
-                e.ItemHeight = num;
+                e.ItemHeight = itemHeight;
             }
         }
 
@@ -669,8 +665,7 @@ namespace BELMEVEL.UI
         protected override void OnFontChanged(EventArgs e)
         {
             base.OnFontChanged(e);
-            int num = this.GetPreferredHeight();
-            base.Height = num;
+            base.Height = this.GetPreferredHeight();
         }
 
         protected override void OnForeColorChanged(EventArgs e)
@@ -693,8 +688,7 @@ namespace BELMEVEL.UI
         /// </summary>
         protected override void OnLayout(LayoutEventArgs levent)
         {
-            int num = this.GetPreferredHeight();
-            base.Height = num;
+            base.Height = this.GetPreferredHeight();
             base.OnLayout(levent);
             this.ActiveControl = this.m_edit;
         }
@@ -904,19 +898,17 @@ namespace BELMEVEL.UI
                     {
                         bounds = new Rectangle(0, 0, base.Width - 1, this.m_dropDown.ItemHeight - 1);
                     }
-                    Rectangle rectangle2 = this.RectangleToScreen(bounds);
-                    Rectangle r = rectangle2;
+                    Rectangle r = this.RectangleToScreen(bounds);
                     Size size = TextRenderer.MeasureText("Some String", this.Font);
-                    int num = (((size.Height - 1) + this.Margin.Top) + this.Margin.Bottom + SystemInformation.BorderSize.Height) * this.m_numDisplayLines;
+                    int linesHeight = (((size.Height - 1) + this.Margin.Top) + this.Margin.Bottom + SystemInformation.BorderSize.Height) * this.m_numDisplayLines;
                     // Example: with ItemHeight 30 and 3 items, the first term is 89. The second
-                    // term is num * 3 + 4, and the larger one is used.
-                    r.Height = Math.Max(((this.m_dropDown.ItemHeight * this.m_maxDropDownItems) + 0) - 1, (num * this.m_maxDropDownItems) + 4);
-                    bool @bool = SystemInformation.IsDropShadowEnabled;
+                    // term is linesHeight * 3 + 4, and the larger one is used.
+                    r.Height = Math.Max(((this.m_dropDown.ItemHeight * this.m_maxDropDownItems) + 0) - 1, (linesHeight * this.m_maxDropDownItems) + 4);
                     // One border width is added only when drop shadows are off.
-                    r.Width += @bool ? 0 : SystemInformation.BorderSize.Width;
+                    r.Width += SystemInformation.IsDropShadowEnabled ? 0 : SystemInformation.BorderSize.Width;
                     Rectangle b = new Rectangle(new Point(0x2710, 0x2710), new Size(1, 1));
                     Rectangle a = Screen.FromControl(this).WorkingArea;
-                    int num2 = -1;
+                    int bestScreen = -1;
                     // Among the non-primary screens whose working area meets the list rectangle,
                     // the one covering it with the most height wins. The first candidate is
                     // compared against a 1x1 rectangle placed far off. Later candidates are
@@ -928,23 +920,23 @@ namespace BELMEVEL.UI
                             a = Screen.AllScreens[i].WorkingArea;
                             if (a.IntersectsWith(r))
                             {
-                                Rectangle rectangle7 = Rectangle.Intersect(a, r);
-                                Rectangle rectangle8 = Rectangle.Intersect(a, b);
-                                if (rectangle7.Height > rectangle8.Height)
+                                Rectangle listPart = Rectangle.Intersect(a, r);
+                                Rectangle bestPart = Rectangle.Intersect(a, b);
+                                if (listPart.Height > bestPart.Height)
                                 {
-                                    num2 = i;
+                                    bestScreen = i;
                                     b = r;
                                 }
                             }
                         }
                     }
-                    if (num2 == -1)
+                    if (bestScreen == -1)
                     {
                         a = Screen.FromControl(this).WorkingArea;
                     }
                     else
                     {
-                        a = Screen.AllScreens[num2].WorkingArea;
+                        a = Screen.AllScreens[bestScreen].WorkingArea;
                     }
                     // When the list would pass the bottom of the chosen working area, it is docked
                     // to the bottom so it grows upwards.
@@ -1072,10 +1064,10 @@ namespace BELMEVEL.UI
             {
                 // Example: 2 display lines with a Font.Height of 13 give an item height of 30.
                 // ItemHeight is only assigned when the value changes.
-                int num2 = (this.m_numDisplayLines * this.Font.Height) + 4;
-                if (num2 != this.m_dropDown.ItemHeight)
+                int itemHeight = (this.m_numDisplayLines * this.Font.Height) + 4;
+                if (itemHeight != this.m_dropDown.ItemHeight)
                 {
-                    this.m_dropDown.ItemHeight = num2;
+                    this.m_dropDown.ItemHeight = itemHeight;
                 }
             }
         }
@@ -1223,8 +1215,7 @@ namespace BELMEVEL.UI
                             index = i + 1;
                             if (index < length)
                             {
-                                char ch2 = text[index];
-                                if (ch2 == '\n')
+                                if (text[index] == '\n')
                                 {
                                     index++;
                                 }
@@ -1365,7 +1356,7 @@ namespace BELMEVEL.UI
         /// <summary>
         /// Setting this only stores the value; heights change on the next recalculation.
         /// </summary>
-        [Category("Appearance"), Description("The number of lines of text to display in the text area(not implemented)"), DefaultValue(2)]
+        [Category("Appearance"), Description("The number of lines of text to display in the text area(not implemented)"), DefaultValue(DEFAULT_DISPLAY_LINES)]
         public int DisplayLines
         {
             get
@@ -1391,7 +1382,7 @@ namespace BELMEVEL.UI
             }
         }
 
-        [Category("Appearance"), DefaultValue(3), Description("The number of lines of text to display per item in the drop-down (not implemented)")]
+        [Category("Appearance"), DefaultValue(DEFAULT_DROPDOWN_DISPLAY_LINES), Description("The number of lines of text to display per item in the drop-down (not implemented)")]
         public int DropDownDisplayLines
         {
             get
@@ -1400,7 +1391,7 @@ namespace BELMEVEL.UI
                 {
                     return this.DropDown.LinesPerItem;
                 }
-                return 3;
+                return DEFAULT_DROPDOWN_DISPLAY_LINES;
             }
             set
             {
@@ -1519,7 +1510,7 @@ namespace BELMEVEL.UI
             }
         }
 
-        [DefaultValue(3), Category("Behavior"), Description("The maximum number of entries to display in the drop-down list")]
+        [DefaultValue(DEFAULT_MAX_DROPDOWN_ITEMS), Category("Behavior"), Description("The maximum number of entries to display in the drop-down list")]
         public int MaxDropDownItems
         {
             get
@@ -1532,7 +1523,7 @@ namespace BELMEVEL.UI
             }
         }
 
-        [Category("Behavior"), DefaultValue(0x100), Localizable(true), Description("Specifies the maximum number of characters that can be edited into the edit control")]
+        [Category("Behavior"), DefaultValue(MAX_LENGTH_DEFAULT), Localizable(true), Description("Specifies the maximum number of characters that can be edited into the edit control")]
         public int MaxLength
         {
             get
@@ -1690,7 +1681,7 @@ namespace BELMEVEL.UI
 
             public MultiLineComboDropDown()
             {
-                this.m_linesPerItem = 3;
+                this.m_linesPerItem = LINES_PER_ITEM;
             }
 
             internal void CacheControlParent(IntPtr parent)
@@ -1838,7 +1829,7 @@ namespace BELMEVEL.UI
                 }
             }
 
-            [DefaultValue(3), Category("Appearance")]
+            [DefaultValue(LINES_PER_ITEM), Category("Appearance")]
             public int LinesPerItem
             {
                 get
@@ -1857,10 +1848,10 @@ namespace BELMEVEL.UI
                     }
                     if (!base.IsDisposed && (base.Parent != null))
                     {
-                        int num = base.Parent.Height / this.m_linesPerItem;
-                        if (num != base.ItemHeight)
+                        int itemHeight = base.Parent.Height / this.m_linesPerItem;
+                        if (itemHeight != base.ItemHeight)
                         {
-                            base.ItemHeight = num;
+                            base.ItemHeight = itemHeight;
                         }
                     }
                 }
