@@ -54,7 +54,7 @@ namespace BELMEVEL.UI
             this.BUTTON_WIDTH = SystemInformation.VerticalScrollBarWidth;
             this.InitializeComponents();
             this.m_edit.MaxLength = MAX_LENGTH_DEFAULT;
-            this.m_style = MultiLineComboBoxStyle.DropDown;
+            this.m_style = DEFAULT_STYLE;
             this.DEFAULT_BACKCOLOR = ComboBox.DefaultBackColor;
             this.DEFAULT_FORECOLOR = ComboBox.DefaultForeColor;
             try
@@ -404,21 +404,21 @@ namespace BELMEVEL.UI
         {
             if ((this.DropDown != null) && (this.DropDown.Items.Count != 0))
             {
-                int x = 0;
+                int index = 0;
                 int selectedIndex = this.DropDown.SelectedIndex;
                 if (selectedIndex == -1)
                 {
-                    x = selectedIndex + 1;
+                    index = selectedIndex + 1;
                 }
                 else if ((selectedIndex + 1) == this.DropDown.Items.Count)
                 {
-                    x = this.DropDown.Items.Count - 1;
+                    index = this.DropDown.Items.Count - 1;
                 }
                 else
                 {
-                    x = selectedIndex + 1;
+                    index = selectedIndex + 1;
                 }
-                this.DropDown.SetSelected(x, true);
+                this.DropDown.SetSelected(index, true);
                 this.SetSelection();
             }
         }
@@ -569,18 +569,18 @@ namespace BELMEVEL.UI
         {
             string[] lines = this.StringToLines(this.m_edit.Text);
             string text = this.LinesToString(lines);
-            string strA = "";
+            string unbrokenText = "";
             if ((this.m_edit.Text != null) && (this.m_edit.Text.Length > 0))
             {
                 for (int i = 0; i < this.m_edit.Text.Length; i++)
                 {
                     if ((this.m_edit.Text[i] != '\n') && (this.m_edit.Text[i] != '\r'))
                     {
-                        strA = strA + ((char)this.m_edit.Text[i]);
+                        unbrokenText = unbrokenText + this.m_edit.Text[i];
                     }
                 }
             }
-            if ((this.m_edit.Text != null) && !string.Equals(strA, text, StringComparison.CurrentCulture))
+            if ((this.m_edit.Text != null) && !string.Equals(unbrokenText, text, StringComparison.CurrentCulture))
             {
                 this.m_dirtyText = true;
                 this.Lines = lines;
@@ -983,17 +983,17 @@ namespace BELMEVEL.UI
         {
             if ((this.DropDown != null) && (this.DropDown.Items.Count != 0))
             {
-                int x = 0;
+                int index = 0;
                 int selectedIndex = this.DropDown.SelectedIndex;
                 if (selectedIndex > 0)
                 {
-                    x = selectedIndex - 1;
+                    index = selectedIndex - 1;
                 }
                 else
                 {
-                    x = 0;
+                    index = 0;
                 }
-                this.DropDown.SetSelected(x, true);
+                this.DropDown.SetSelected(index, true);
                 this.SetSelection();
             }
         }
@@ -1308,7 +1308,6 @@ namespace BELMEVEL.UI
             {
                 if (this.m_clientPanel != null)
                 {
-                    Rectangle empty = Rectangle.Empty;
                     if (this.RightToLeft == RightToLeft.Yes)
                     {
                         return new Rectangle(this.m_clientPanel.Left + 1, 1, this.BUTTON_WIDTH - 1, this.m_clientPanel.Height - 3);
