@@ -66,22 +66,19 @@ namespace BalloonCS
         {
             if (caption != null && caption.Length != 0)
             {
-                object tempLoc_tools = control;
                 // The comparison is by reference, so an equal but distinct string still replaces
                 // the entry and redraws the tip.
-                if (tools.Contains(tempLoc_tools) && object.ReferenceEquals(tools[tempLoc_tools], caption))
+                if (tools.Contains(control) && object.ReferenceEquals(tools[control], caption))
                 {
                     return;
                 }
-                object tempLoc_tools2 = control;
-                object tempLoc_caption = caption;
-                if (tools.Contains(tempLoc_tools2))
+                if (tools.Contains(control))
                 {
-                    tools[tempLoc_tools2] = tempLoc_caption;
+                    tools[control] = caption;
                 }
                 else
                 {
-                    tools.Add(tempLoc_tools2, tempLoc_caption);
+                    tools.Add(control, caption);
                 }
                 if (activeControl == control)
                 {
@@ -208,8 +205,7 @@ namespace BalloonCS
         {
             if (disposing)
             {
-                var tempLoc_tools = tools;
-                foreach (DictionaryEntry tool in tempLoc_tools)
+                foreach (DictionaryEntry tool in tools)
                 {
                     Control t = (Control)tool.Key;
                     t.HelpRequested -= OnHelpRequested;
@@ -233,8 +229,7 @@ namespace BalloonCS
             // swallowed.
             try
             {
-                var tempLoc_tools = tools;
-                foreach (DictionaryEntry tool in tempLoc_tools)
+                foreach (DictionaryEntry tool in tools)
                 {
                     Control t = (Control)tool.Key;
                     t.MouseHover -= OnMouseHover;

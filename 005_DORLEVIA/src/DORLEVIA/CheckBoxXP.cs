@@ -33,7 +33,7 @@ namespace DORLEVIA
 		/// <param name="eventargs"></param>
 		protected override void OnMouseEnter(System.EventArgs eventargs) {			
             // The base handler is not called, so MouseEnter subscribers are not notified.
-            FillColor = Color.FromArgb(230,239,252);
+            FillColor = BackgroundHighlightColor;
 		}
 
 		/// <summary>

@@ -18,7 +18,7 @@ namespace DORLEVIA
 		private static Color bgColor;
 		private static Color imageColColor;
 		private static bool needToUpdateColors;
-		private static EventHandler h;
+		private static EventHandler menuColorsChanged;
 
 		// Methods
 		public static void UpdateMenuColors()
@@ -45,8 +45,8 @@ namespace DORLEVIA
 				imageColColor = SystemColors.InactiveBorder;
 			}
 			needToUpdateColors = false;
-			if (h != null){
-				h(null, EventArgs.Empty);
+			if (menuColorsChanged != null){
+				menuColorsChanged(null, EventArgs.Empty);
 			}
 		}
 
@@ -58,12 +58,12 @@ namespace DORLEVIA
 			[MethodImpl(MethodImplOptions.Synchronized)]
 			add
 			{
-				h = (EventHandler) Delegate.Combine(h, value);
+				menuColorsChanged = (EventHandler) Delegate.Combine(menuColorsChanged, value);
 			}
 			[MethodImpl(MethodImplOptions.Synchronized)]
 			remove
 			{
-				h = (EventHandler) Delegate.Remove(h, value);
+				menuColorsChanged = (EventHandler) Delegate.Remove(menuColorsChanged, value);
 			}
 		}
 		#pragma warning restore
@@ -99,10 +99,10 @@ namespace DORLEVIA
 		{
 			if (front.A != 255)
 			{
-				float num = ((float) front.A) / 255f;
-				int red = (int) ((front.R - back.R) * num) + back.R;
-				int green = (int) ((front.G - back.G) * num) + back.G;
-				int blue = (int) ((front.B - back.B) * num) + back.B;
+				float opacity = front.A / 255f;
+				int red = (int) ((front.R - back.R) * opacity) + back.R;
+				int green = (int) ((front.G - back.G) * opacity) + back.G;
+				int blue = (int) ((front.B - back.B) * opacity) + back.B;
 				red = ((red - back.R) * 255) / _alpha;
 				green = ((green - back.G) * 255) / _alpha;
 				blue = ((blue - back.B) * 255) / _alpha;
