@@ -36,7 +36,7 @@ namespace LorveTor.Graphics.Render
         /// <param name="key">
         public int Add(Region rgn, Control key)
         {
-            int functionReturnValue = default;
+            int count = default;
             try
             {
                 // A control that is already present keeps a single entry whose region is replaced,
@@ -45,19 +45,19 @@ namespace LorveTor.Graphics.Render
                 if ((RegionCol.ContainsKey(key)))
                 {
                     RegionCol[key] = rgn;
-                    functionReturnValue = RegionCol.Count;
+                    count = RegionCol.Count;
                 }
                 else
                 {
                     RegionCol.Add(key, rgn);
-                    functionReturnValue = RegionCol.Count;
+                    count = RegionCol.Count;
                 }
             }
             catch
             {
-                functionReturnValue = RegionCol.Count;
+                count = RegionCol.Count;
             }
-            return functionReturnValue;
+            return count;
         }
 
         /// <summary>
@@ -95,15 +95,15 @@ namespace LorveTor.Graphics.Render
         /// </summary>
         public ArrayList GetAllRadio()
         {
-            var functionReturnValue = new ArrayList();
+            var radios = new ArrayList();
             foreach (DictionaryEntry kvp in RegionCol)
             {
-                ArrayList temp = new ArrayList();
-                temp.Add((Region)kvp.Value);
-                temp.Add(kvp.Key);
-                functionReturnValue.Add(temp);
+                ArrayList pair = new ArrayList();
+                pair.Add((Region)kvp.Value);
+                pair.Add(kvp.Key);
+                radios.Add(pair);
             }
-            return functionReturnValue;
+            return radios;
         }
 
         /// <summary>
@@ -124,8 +124,7 @@ namespace LorveTor.Graphics.Render
         {
             try
             {
-                var tempLoc_RegionCol = RegionCol;
-                foreach (DictionaryEntry reg in tempLoc_RegionCol)
+                foreach (DictionaryEntry reg in RegionCol)
                 {
                     if (((Region)reg.Value).IsVisible(x, y))
                     {
