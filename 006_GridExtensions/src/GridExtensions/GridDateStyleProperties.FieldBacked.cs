@@ -79,7 +79,7 @@ namespace GridExtensions
 				if (!HasMinDate)
 					return this.m_MinDate;
 				else
-					return (DateTime) m_MinDate;
+					return m_MinDate;
 			}
 			set 
 			{
@@ -144,7 +144,7 @@ namespace GridExtensions
 				if (!HasMaxDate)
 					return this.m_MaxDate;
 				else
-					return (DateTime) m_MaxDate;
+					return m_MaxDate;
 			}
 			set 
 			{
@@ -208,7 +208,7 @@ namespace GridExtensions
 				if (!HasCurrentDate)
 					return this.m_CurrentDate;
 				else
-					return (DateTime) m_CurrentDate;
+					return m_CurrentDate;
 			}
 			set 
 			{
@@ -271,7 +271,7 @@ namespace GridExtensions
 				if (!HasValue)
 					return this.m_DateValue;
 				else
-					return (DateTime) m_DateValue;
+					return m_DateValue;
 			}
 			set 
 			{
@@ -338,7 +338,7 @@ namespace GridExtensions
      		   if (!HasAllowBlank)
      		      return this.m_AllowBlank;
      		   else
-     		      return (bool) m_AllowBlank;
+     		      return m_AllowBlank;
      		}
 
         	set 
@@ -408,7 +408,7 @@ namespace GridExtensions
      		   if (!HasText)
      		      return this.m_Text;
      		   else
-     		      return (string) m_Text;
+     		      return m_Text;
      		}
 
         	set 

@@ -58,7 +58,7 @@ namespace GridExtensions
 				if (!HasExtraData)
 					return this.m_ExtraData;
 				else
-					return (object) m_ExtraData;
+					return m_ExtraData;
 			}
 			set 
 			{

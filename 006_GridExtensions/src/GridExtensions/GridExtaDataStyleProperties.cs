@@ -57,9 +57,8 @@ namespace GridExtensions
 		{
 		    get 
 		    {
-                // The cast to object changes nothing, so any stored value, including null, comes
-                // back as stored.
-                return (object) GetValue("ExtraData");
+                // Any stored value, including null, comes back as stored.
+                return GetValue("ExtraData");
 		    }
 		    set 
 		    {

@@ -64,7 +64,7 @@ namespace GridExtensions
 				if (!HasUnit)
 					return this.m_Unit;
 				else
-					return (string) m_Unit;
+					return m_Unit;
 			}
 			set 
 			{
@@ -128,7 +128,7 @@ namespace GridExtensions
 				if (!HasValue)
 					return this.m_Value;
 				else
-					return (decimal) m_Value;
+					return m_Value;
 			}
 			set 
 			{
@@ -194,7 +194,7 @@ namespace GridExtensions
 				if (!HasDecimalPlaces)
 					return this.m_DecimalPlaces;
 				else
-					return (int) m_DecimalPlaces;
+					return m_DecimalPlaces;
 			}
 			set 
 			{

@@ -55,7 +55,7 @@ namespace GridExtensions
 				if (!HasSmartTagDetails)
 					return this._SmartTagDetails;
 				else
-					return (CellSmartTagDetails) _SmartTagDetails;
+					return _SmartTagDetails;
 			}
 			set 
 			{
@@ -116,7 +116,7 @@ namespace GridExtensions
 				if (!HasColumnsToHideInGridListControl)
 					return this._ColumnsToHideInGridListControl;
 				else
-					return (int) _ColumnsToHideInGridListControl;
+					return _ColumnsToHideInGridListControl;
 			}
 			set 
 			{
