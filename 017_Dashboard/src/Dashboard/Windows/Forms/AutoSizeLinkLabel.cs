@@ -117,10 +117,10 @@ namespace Dashboard.Windows.Forms
 			Graphics g = Graphics.FromImage(bm);
 			// Height grows in 16-pixel steps until it reaches the measured width. For example, a
 			// measured width of 40 gives 48.
-			SizeF sf2 = g.MeasureString(text, this.Font, 1);
+			SizeF textSize = g.MeasureString(text, this.Font, 1);
 
 			height = 16;
-			while ( height < sf2.Width )
+			while ( height < textSize.Width )
 				height = height + 16;
 
 			this.Size = new Size(this.Size.Width, (int)height);
