@@ -21,10 +21,10 @@ namespace Dashboard.Windows.Forms
 		#region Variable Declarations
 
 		/// <summary>
-		/// This is a view over someItems and keeps no storage of its own.
+		/// This is a view over taskItems and keeps no storage of its own.
 		/// </summary>
-		private TaskItemCollection someItemCollection;
-		private ArrayList someItems;
+		private TaskItemCollection taskItemCollection;
+		private ArrayList taskItems;
 
 		private TaskItem activeTaskItem;
 		private System.Windows.Forms.ToolTip exToolTip1;
@@ -37,9 +37,9 @@ namespace Dashboard.Windows.Forms
 		{
 			// This call is required by the Windows.Forms Designer.
 			InitializeComponent();
-			this.someItems = new ArrayList();
-			this.someItemCollection = CreateItemCollection();
-			this.someItemCollection.Changed += (sender, e) => FitItems();
+			this.taskItems = new ArrayList();
+			this.taskItemCollection = CreateItemCollection();
+			this.taskItemCollection.Changed += (sender, e) => FitItems();
 		}
 
 		/// <summary>
@@ -56,7 +56,7 @@ namespace Dashboard.Windows.Forms
 		/// </summary>
 		private void FitItems()
 		{
-			if (ExpandedState) Height = taskPaneTitle1.Height + 4 + someItems.Count * RowHeight + 32;
+			if (ExpandedState) Height = taskPaneTitle1.Height + 4 + taskItems.Count * RowHeight + 32;
 		}
 
 		protected override void Dispose( bool disposing )
@@ -125,7 +125,7 @@ namespace Dashboard.Windows.Forms
 
 			get
 			{
-				return this.someItemCollection;
+				return this.taskItemCollection;
 			}
 		}
 
@@ -177,11 +177,11 @@ namespace Dashboard.Windows.Forms
 			{
 				if ( CurrentStatus == Action.Expanded )
 				{
-					TaskItem someItem;
+					TaskItem itemUnderMouse;
 
-					if ( IsMouseOverAnyItem(e, out someItem) )
+					if ( IsMouseOverAnyItem(e, out itemUnderMouse) )
 					{
-						FireItemClick(someItem);
+						FireItemClick(itemUnderMouse);
 					}
 					else
 					{
@@ -209,11 +209,11 @@ namespace Dashboard.Windows.Forms
 			{
 				case Action.Expanded :
 				case Action.Expanding :
-					TaskItem someItem;
+					TaskItem itemUnderMouse;
 
-					if ( IsMouseOverAnyItem(e, out someItem ) )
+					if ( IsMouseOverAnyItem(e, out itemUnderMouse ) )
 					{
-						activeTaskItem = someItem;
+						activeTaskItem = itemUnderMouse;
 					}
 					else
 					{
@@ -269,17 +269,17 @@ namespace Dashboard.Windows.Forms
 		/// <summary>
 		/// The first item in collection order whose rectangle contains the point wins.
 		/// </summary>
-		private bool IsMouseOverAnyItem(MouseEventArgs e, out TaskItem someItem)
+		private bool IsMouseOverAnyItem(MouseEventArgs e, out TaskItem itemUnderMouse)
 		{
 			bool blReturnValue = false;
 
-			someItem = null;
+			itemUnderMouse = null;
 
-			foreach (TaskItem item in this.someItemCollection.InnerArray)
+			foreach (TaskItem item in this.taskItemCollection.InnerArray)
 			{
 				if (item.Bounds.Contains(e.X, e.Y))
 				{
-					someItem = item;
+					itemUnderMouse = item;
 
 					blReturnValue = true;
 
@@ -297,7 +297,7 @@ namespace Dashboard.Windows.Forms
 
 			// The hovered item uses alpha 25 and the others alternate between 1 and 0. For
 			// example, Navy blue 128 at alpha 25 over Black gives blue 12, and at alpha 1 gives 0.
-			foreach (TaskItem item in this.someItemCollection.InnerArray) {
+			foreach (TaskItem item in this.taskItemCollection.InnerArray) {
 				if (object.ReferenceEquals(item,activeTaskItem))
 				{
 					opacity = 25;
@@ -306,7 +306,7 @@ namespace Dashboard.Windows.Forms
 				{
 					// IndexOf returns the first occurrence, so an instance added twice gets the
 					// same parity both times.
-					if ( this.someItemCollection.InnerArray.IndexOf(item) % 2 != 0 )
+					if ( this.taskItemCollection.InnerArray.IndexOf(item) % 2 != 0 )
 						opacity = 0;
 					else
 						opacity = 1;
@@ -317,7 +317,7 @@ namespace Dashboard.Windows.Forms
 			Brush handlePeaksBrush = new SolidBrush(this.StartColor);
 			Brush itemBackGroundBrush = new SolidBrush(this.EndColor);
 
-			foreach (TaskItem item in this.someItemCollection.InnerArray)
+			foreach (TaskItem item in this.taskItemCollection.InnerArray)
 			{
 				DrawItem (g, item, handlePeaksBrush);
 			}
@@ -334,7 +334,7 @@ namespace Dashboard.Windows.Forms
 		{
 			Size imageSize = imageList != null ? imageList.ImageSize : Size.Empty;
 			int rowHeight = RowHeight;
-			int top = taskPaneTitle1.Height + 4 + this.someItemCollection.InnerArray.IndexOf(item) * rowHeight;
+			int top = taskPaneTitle1.Height + 4 + this.taskItemCollection.InnerArray.IndexOf(item) * rowHeight;
 			item.Bounds = new RectangleF(4, top, ClientRectangle.Width - 8, rowHeight);
 
 			if (imageList != null && item.ImageIndex >= 0 && item.ImageIndex < imageList.Images.Count)
@@ -392,7 +392,7 @@ namespace Dashboard.Windows.Forms
     #region Task Item Collection
 
     /// <summary>
-    /// IList wrapper over the owner's someItems, and every mutation raises Changed. Add accepts any
+    /// IList wrapper over the owner's taskItems, and every mutation raises Changed. Add accepts any
     /// object, but the typed indexer, the enumerator and the drawing loops cast to TaskItem, which
     /// throws InvalidCastException for anything else.
     /// </summary>
@@ -440,7 +440,7 @@ namespace Dashboard.Windows.Forms
 
             { 
 
-                return this.owner.someItems; 
+                return this.owner.taskItems; 
 
             }
 
@@ -475,7 +475,7 @@ namespace Dashboard.Windows.Forms
 
             {
 
-                return ( TaskItem )this.owner.someItems[ index ];
+                return ( TaskItem )this.owner.taskItems[ index ];
 
             }
 
@@ -483,7 +483,7 @@ namespace Dashboard.Windows.Forms
 
             {
 
-                this.owner.someItems[ index ] = value;
+                this.owner.taskItems[ index ] = value;
 
                 this.OnChanged();
 
@@ -497,7 +497,7 @@ namespace Dashboard.Windows.Forms
 
         {
 
-            this.owner.someItems.Add( item );
+            this.owner.taskItems.Add( item );
 
             this.OnChanged();
 
@@ -509,7 +509,7 @@ namespace Dashboard.Windows.Forms
 
         {
 
-            this.owner.someItems.AddRange( items );
+            this.owner.taskItems.AddRange( items );
 
             this.OnChanged();
 
@@ -525,7 +525,7 @@ namespace Dashboard.Windows.Forms
 
             {
 
-                return this.owner.someItems[ index ];
+                return this.owner.taskItems[ index ];
 
             }
 
@@ -533,7 +533,7 @@ namespace Dashboard.Windows.Forms
 
             {
 
-                this.owner.someItems[ index ] = value;
+                this.owner.taskItems[ index ] = value;
 
                 this.OnChanged();
 
@@ -547,7 +547,7 @@ namespace Dashboard.Windows.Forms
 
         {
 
-            foreach( TaskItem item in this.owner.someItems)
+            foreach( TaskItem item in this.owner.taskItems)
 
             {
 
@@ -565,7 +565,7 @@ namespace Dashboard.Windows.Forms
 
             {
 
-                return this.owner.someItems.Count;
+                return this.owner.taskItems.Count;
 
             }
 
@@ -577,7 +577,7 @@ namespace Dashboard.Windows.Forms
 
         {
 
-            this.owner.someItems.RemoveAt( index );
+            this.owner.taskItems.RemoveAt( index );
 
             this.OnChanged();
 
@@ -589,7 +589,7 @@ namespace Dashboard.Windows.Forms
 
         {
 
-            this.owner.someItems.Remove( value );
+            this.owner.taskItems.Remove( value );
 
             this.OnChanged();
 
@@ -601,7 +601,7 @@ namespace Dashboard.Windows.Forms
 
         {
 
-            this.owner.someItems.Insert( index, item );
+            this.owner.taskItems.Insert( index, item );
 
             this.OnChanged();
 
@@ -613,7 +613,7 @@ namespace Dashboard.Windows.Forms
 
         {
 
-            return this.owner.someItems.IndexOf( value );
+            return this.owner.taskItems.IndexOf( value );
 
         }
 
@@ -639,7 +639,7 @@ namespace Dashboard.Windows.Forms
 
         {
 
-            this.owner.someItems.Clear();
+            this.owner.taskItems.Clear();
 
             this.OnChanged();
 
@@ -651,7 +651,7 @@ namespace Dashboard.Windows.Forms
 
         {
 
-            return this.owner.someItems.Contains( value );
+            return this.owner.taskItems.Contains( value );
 
         }
 
@@ -661,7 +661,7 @@ namespace Dashboard.Windows.Forms
 
         {
 
-            this.owner.someItems.CopyTo( dest, index );
+            this.owner.taskItems.CopyTo( dest, index );
 
         }
 
@@ -671,7 +671,7 @@ namespace Dashboard.Windows.Forms
 
         {
 
-            int index = this.owner.someItems.Add( item );
+            int index = this.owner.taskItems.Add( item );
 
             this.OnChanged();
 
