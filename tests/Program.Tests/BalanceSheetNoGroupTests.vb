@@ -2,7 +2,7 @@
 Partial Public Class ReportsR1Tests
 
     <Fact>
-    Public Sub R8BalanceSheetLeavesOutALedgerWithNoGroup()
+    Public Sub BalanceSheetLeavesOutALedgerWithNoGroup()
         db.Execute("ReportCo", "UPDATE LEDGER SET ParentID = NULL WHERE Name = 'Furniture'")
         Try
             WithMain(Sub(main)

@@ -6,7 +6,7 @@ Imports BELMEVEL.Reports
 Partial Public Class ReportsR1Tests
 
     <Fact>
-    Public Sub R2BankDateTypedInTheGridIsSavedShownAgainAndCounted()
+    Public Sub BankDateTypedInTheGridIsSavedShownAgainAndCounted()
         Dim typed As String = New Date(2026, 12, 12).ToShortDateString()
         Try
             WithMain(Sub(main)

@@ -28,12 +28,12 @@ Public Class Form27ADialogTests
     End Sub
 
     <Fact>
-    Public Sub R41Form27AOpensAndItsInvoicePageShowsItsFields()
+    Public Sub Form27AOpensAndItsInvoicePageShowsItsFields()
         AssertFieldsShow(CType(Activator.CreateInstance(GetType(DlgCRForm27A1).Assembly.GetType("BELMEVEL.Reports.DlgCRForm27A")), Form), "TabPage2")
     End Sub
 
     <Fact>
-    Public Sub R41Form27A1ShowsItsBoxesOnItsPageTheDateTillAnnexuresAndLastReceiptBesideTheirLabels()
+    Public Sub Form27A1ShowsItsBoxesOnItsPageTheDateTillAnnexuresAndLastReceiptBesideTheirLabels()
         Dim dlg As New DlgCRForm27A1(New ParamTCS27B(), "3895")
         AssertFieldsShow(dlg, "TabPageAdv1")
         For Each box As String() In {({"txtDateTill", "Label13"}), ({"txtNoOfAnnexures", "Label12"}), ({"txtPreviousReceipt", "Label2"})}

@@ -9,7 +9,7 @@ Public Class ItemMonthlySummaryListTextTests
     End Sub
 
     <Fact>
-    Public Sub R26F12ItemListRowsHoldTheItemNames()
+    Public Sub ItemMonthlySummaryF12ItemListRowsHoldTheItemNames()
         ReportsR24Tests.WithMain(Sub(main)
                                      OpenGalleryEntry(Of BELMEVEL.UI.ReportForm)(main, Keys.Alt Or Keys.R, "StockItemMonthlySummary")
                                      ReportsR24Tests.Customize(main, Sub(dlg)

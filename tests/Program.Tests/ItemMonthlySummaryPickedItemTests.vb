@@ -9,7 +9,7 @@ Public Class ItemMonthlySummaryPickedItemTests
     End Sub
 
     <Fact>
-    Public Sub R26F12ShowsTheItemBoxAndPeriodAndOKShowsThePickedItemsMonths()
+    Public Sub ItemMonthlySummaryF12ShowsTheItemBoxAndPeriodAndOKShowsThePickedItemsMonths()
         ReportsR24Tests.WithMain(Sub(main)
                                      OpenGalleryEntry(Of BELMEVEL.UI.ReportForm)(main, Keys.Alt Or Keys.R, "StockItemMonthlySummary")
                                      Dim report As Form = main.MdiChildren.OfType(Of frmStockItemMonthlySummary)().Single()

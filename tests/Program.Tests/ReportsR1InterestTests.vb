@@ -11,7 +11,7 @@ Partial Public Class ReportsR1Tests
     ''' all of December's 40: 74.67.
     ''' </summary>
     <Fact>
-    Public Sub R4LedgerInterestWorksTheInterestOnTheBalanceRangeByRange()
+    Public Sub LedgerInterestWorksTheInterestOnTheBalanceRangeByRange()
         db.Execute("ReportCo", "UPDATE LEDGER SET IsInterestOn = 1 WHERE Name IN ('Ravi Traders', 'Mehta Supplies')")
         db.Execute("ReportCo", "INSERT INTO LedgerInterestDetail (BillID, InterestRate, Style) SELECT ID, CASE WHEN Name = 'Ravi Traders' THEN 18 ELSE 12 END, CASE WHEN Name = 'Ravi Traders' THEN 1 ELSE 2 END " &
                    "FROM LEDGER WHERE IsInterestOn = 1 AND NOT EXISTS (SELECT 1 FROM LedgerInterestDetail d WHERE d.BillID = LEDGER.ID)")

@@ -9,7 +9,7 @@ Imports BELMEVEL.Reports
 Partial Public Class ReportsR1Tests
 
     <Fact>
-    Public Sub R11MonthlyCashFlowShowsEachMonthsInflowAndOutflow()
+    Public Sub MonthlyCashFlowShowsEachMonthsInflowAndOutflow()
         WithMain(Sub(main)
                      Dim report As Form = Open("MonthlyCashFlow")
                      Assert.Contains("December 2026 12000 10000 2000", Lines(report, 1, 2, 3, 4))
@@ -23,7 +23,7 @@ Partial Public Class ReportsR1Tests
     End Sub
 
     <Fact>
-    Public Sub R11MonthlyCashFlowByDayListsEachDay()
+    Public Sub MonthlyCashFlowByDayListsEachDay()
         WithMain(Sub(main)
                      Dim report As Form = CType(New ReportsFactory().ShowReport("MonthlyCashFlow", New ParamMonthlyCashFlow With {.StartDate = New Date(2026, 12, 14), .EndDate = New Date(2026, 12, 16), .Periodicity = Periodicity.Daily}), Form)
                      Assert.Equal({"14-Dec-2026 0 0 0", "15-Dec-2026 12000 10000 2000", "16-Dec-2026 0 0 0"}, Lines(report, 1, 2, 3, 4))
@@ -31,7 +31,7 @@ Partial Public Class ReportsR1Tests
     End Sub
 
     <Fact>
-    Public Sub R11MonthlyFundFlowShowsTheWorkingCapitalMonthByMonth()
+    Public Sub MonthlyFundFlowShowsTheWorkingCapitalMonthByMonth()
         WithMain(Sub(main)
                      Open("MonthlyFundFlow")
                      ' Working capital: 50000 cash from Dec 2025; Nov 2026 4000 cash paid ahead to Mehta (no change);
@@ -46,7 +46,7 @@ Partial Public Class ReportsR1Tests
     End Sub
 
     <Fact>
-    Public Sub R17ListOfAccountsListsEachGroupWithItsLedgersAndSubGroups()
+    Public Sub ListOfAccountsListsEachGroupWithItsLedgersAndSubGroups()
         WithMain(Sub(main)
                      Dim report As Form = Open("LOA")
                      Customize(main, Sub(dlg) Return)

@@ -9,7 +9,7 @@ Imports BELMEVEL.Reports
 Partial Public Class ReportsR1Tests
 
     <Fact>
-    Public Sub R8BalanceSheetBalancesLiabilitiesAndProfitWithAssets()
+    Public Sub BalanceSheetBalancesLiabilitiesAndProfitWithAssets()
         WithMain(Sub(main)
                      Dim report As Form = Open("BalanceSheet")
                      Customize(main, Sub(dlg)
@@ -25,7 +25,7 @@ Partial Public Class ReportsR1Tests
     End Sub
 
     <Fact>
-    Public Sub R13VoucherRegisterCountsTheVouchersOfATypeMonthByMonth()
+    Public Sub VoucherRegisterCountsTheVouchersOfATypeMonthByMonth()
         db.Execute("ReportCo", "UPDATE Vouchers SET VoucherTypesID = 1 WHERE VoucherNumber LIKE 'P-%'")
         WithMain(Sub(main)
                      Dim report As Form = Open("VoucherRegister")
@@ -48,7 +48,7 @@ Partial Public Class ReportsR1Tests
     End Sub
 
     <Fact>
-    Public Sub R3BillsReceivableListsTheDebtorsPendingBills()
+    Public Sub BillsReceivableListsTheDebtorsPendingBills()
         AddBillINV1()
         WithMain(Sub(main)
                      Dim report As Form = Open("BillsReceivables")
@@ -70,7 +70,7 @@ Partial Public Class ReportsR1Tests
     End Function
 
     <Fact>
-    Public Sub R11CashFlowAndReceiptsAndPaymentsTakeTheCashAndBankLines()
+    Public Sub CashFlowAndReceiptsAndPaymentsTakeTheCashAndBankLines()
         WithMain(Sub(main)
                      Dim report As Form = Open("CashFlow")
                      Assert.Equal({"Sundry Debtors 12000 Fixed Assets 7000", "Ravi Traders 12000 Furniture 7000", "Indirect Expenses 3000", "Rent 3000", "Sundry Creditors 4000", "Mehta Supplies 4000"}, Lines(report, 1, 2, 3, 4))
@@ -88,7 +88,7 @@ Partial Public Class ReportsR1Tests
                  End Sub)
     End Sub
     <Fact>
-    Public Sub R11FundFlowSetsTheProfitAndLongTermMovesAgainstTheWorkingCapital()
+    Public Sub FundFlowSetsTheProfitAndLongTermMovesAgainstTheWorkingCapital()
         WithMain(Sub(main)
                      Dim report As Form = Open("FundFlow")
                      ' 2026: profit 17000; furniture bought 7000; working capital from 50000 (cash) to 60000 (56000 current assets, Mehta 4000 paid in advance).
@@ -99,7 +99,7 @@ Partial Public Class ReportsR1Tests
                  End Sub)
     End Sub
     <Fact>
-    Public Sub R10RatioAnalysisWorksTheRatiosOutOfTheGroups()
+    Public Sub RatioAnalysisWorksTheRatiosOutOfTheGroups()
         WithMain(Sub(main)
                      Dim report As Form = Open("RatioAnalysis")
                      Dim shown As String() = Lines(report, 1, 2)
@@ -129,7 +129,7 @@ Partial Public Class ReportsR1Tests
     End Function
 
     <Fact>
-    Public Sub R15DepreciationRunsOverThePeriodItsOptionsGive()
+    Public Sub DepreciationRunsOverThePeriodItsOptionsGive()
         WithMain(Sub(main)
                      Dim report As Form
                      ' Furniture 7000 at 10 % a year, bought 15-Dec-2026: 17 days to the 31st, 6 to the 20th.
@@ -157,7 +157,7 @@ Partial Public Class ReportsR1Tests
                  End Sub)
     End Sub
     <Fact>
-    Public Sub R13VoucherExtractTotalsTheLedgersOfAVoucherType()
+    Public Sub VoucherExtractTotalsTheLedgersOfAVoucherType()
         db.Execute("ReportCo", "UPDATE Vouchers SET VoucherTypesID = 1 WHERE VoucherNumber LIKE 'P-%'")
         WithMain(Sub(main)
                      Dim report As Form = Open("VoucherExtract")
@@ -172,7 +172,7 @@ Partial Public Class ReportsR1Tests
                  End Sub)
     End Sub
     <Fact>
-    Public Sub R18StatisticsCountsTheVouchersOfThePeriodAndTheMasters()
+    Public Sub StatisticsCountsTheVouchersOfThePeriodAndTheMasters()
         WithMain(Sub(main)
                      Dim report As Form = Open("Statistics")
                      Assert.Contains("Total 5", Lines(report, 1, 2))
@@ -182,7 +182,7 @@ Partial Public Class ReportsR1Tests
                  End Sub)
     End Sub
     <Fact>
-    Public Sub R20LetterOfCreditShowsTheLCTheLCScreenSaved()
+    Public Sub LetterOfCreditShowsTheLCTheLCScreenSaved()
         WithMain(Sub(main)
                      If db.Query("ReportCo", "SELECT iLCMasterId FROM tblLCMaster WHERE LCName = 'Import LC 1'").Rows.Count = 0 Then
                          Call New BELMEVEL.Masters.MasterFactory().Show(WID.Masters.LCManagement.LCMaster)
@@ -199,7 +199,7 @@ Partial Public Class ReportsR1Tests
                  End Sub)
     End Sub
     <Fact>
-    Public Sub R5PaymentPerformanceAveragesTheDaysTheDebtorsTookToPay()
+    Public Sub PaymentPerformanceAveragesTheDaysTheDebtorsTookToPay()
         AddBillINV1()
         WithMain(Sub(main)
                      Dim report As Form = Open("GroupPaymentPerformance")
@@ -212,7 +212,7 @@ Partial Public Class ReportsR1Tests
                  End Sub)
     End Sub
     <Fact>
-    Public Sub R6LedgerMonthlySummaryChartHasABarAMonthForDebitsAndCredits()
+    Public Sub LedgerMonthlySummaryChartHasABarAMonthForDebitsAndCredits()
         WithMain(Sub(main)
                      Dim report As Form = Open("LedgerMonthlySummaryChart")
                      Dim chart As DevExpress.XtraCharts.ChartControl = CType(Field(report, "ChartControl1"), DevExpress.XtraCharts.ChartControl)
@@ -237,7 +237,7 @@ Partial Public Class ReportsR1Tests
     End Sub
 
     <Fact>
-    Public Sub R7CostCentreReportsSumWhatTheLinesAllocatedToEachCentre()
+    Public Sub CostCentreReportsSumWhatTheLinesAllocatedToEachCentre()
         AddCostCentres()
         WithMain(Sub(main)
                      Dim report As Form = Open("CostCentreBreakup")
@@ -256,7 +256,7 @@ Partial Public Class ReportsR1Tests
     End Sub
 
     <Fact>
-    Public Sub R7CostCentreBreakupF12ListsTheCostCentresAndShowsTheOnePicked()
+    Public Sub CostCentreBreakupF12ListsTheCostCentresAndShowsTheOnePicked()
         AddCostCentres()
         WithMain(Sub(main)
                      Dim report As Form = Open("CostCentreBreakup")
@@ -279,7 +279,7 @@ End Class
 Partial Public Class ReportsR24Tests
 
     <Fact>
-    Public Sub R22StockSummaryValuesTheClosingStockByTheChosenMethod()
+    Public Sub StockSummaryValuesTheClosingStockByTheChosenMethod()
         WithMain(Sub(main)
                      Dim report As Form = Open("StockSummaryNew")
                      Dim grd As Syncfusion.Windows.Forms.Grid.GridControl = CType(Field(report, "grd"), Syncfusion.Windows.Forms.Grid.GridControl)
@@ -294,7 +294,7 @@ Partial Public Class ReportsR24Tests
                  End Sub)
     End Sub
     <Fact>
-    Public Sub R23PhysicalStockWorksheetListsTheBookStockToCount()
+    Public Sub PhysicalStockWorksheetListsTheBookStockToCount()
         WithMain(Sub(main)
                      Dim report As Form = Open("PhysicalStockWorksheet")
                      Dim grd As Syncfusion.Windows.Forms.Grid.GridControl = CType(Field(report, "grd"), Syncfusion.Windows.Forms.Grid.GridControl)
@@ -305,7 +305,7 @@ Partial Public Class ReportsR24Tests
                  End Sub)
     End Sub
     <Fact>
-    Public Sub R13InventoryExtractTotalsTheItemsAVoucherTypeMoved()
+    Public Sub InventoryExtractTotalsTheItemsAVoucherTypeMoved()
         WithMain(Sub(main)
                      Dim report As Form = Open("InventoryExtract")
                      Dim grd As Syncfusion.Windows.Forms.Grid.GridControl = CType(Field(report, "grd"), Syncfusion.Windows.Forms.Grid.GridControl)

@@ -8,7 +8,7 @@ Imports BELMEVEL.Reports
 Partial Public Class ReportsR1Tests
 
     <Fact>
-    Public Sub R8BalanceSheetF12ShowsTheValuationTypeChosenLastTime()
+    Public Sub BalanceSheetF12ShowsTheValuationTypeChosenLastTime()
         Dim shown As String = Nothing
         Dim listed As Integer
         WithMain(Sub(main)
@@ -25,7 +25,7 @@ Partial Public Class ReportsR1Tests
     End Sub
 
     <Fact>
-    Public Sub R7CostCentreMonthlySummaryOptionsShowTheOptionsTheyAreGiven()
+    Public Sub CostCentreMonthlySummaryOptionsShowTheOptionsTheyAreGiven()
         WithMain(Sub(main)
                      Using dlg As New DlgCRCCMontlySummary(New ParamCCMonthly With {.CostCentre = ""}, "")
                          dlg.UpdateControls(New ParamCCMonthly With {.CostCentre = "", .ShowAverage = True, .ShowPercentage = True})
@@ -36,7 +36,7 @@ Partial Public Class ReportsR1Tests
     End Sub
 
     <Fact>
-    Public Sub R5LedgerPaymentPerformanceOptionsListTheDebtorsAndCreditorsLedgers()
+    Public Sub LedgerPaymentPerformanceOptionsListTheDebtorsAndCreditorsLedgers()
         WithMain(Sub(main)
                      Using dlg As New DlgCRLedgerPaymentPerformance(New ParamLedgerPaymentPerformance With {.LedgerName = "Ravi Traders"}, "")
                          dlg.Show(main)

@@ -87,7 +87,7 @@ Public Class ReportsR1Tests
     End Function
 
     <Fact>
-    Public Sub R1DayBookF12ChangesItsPeriod()
+    Public Sub DayBookF12ChangesItsPeriod()
         WithMain(Sub(main)
                      Dim report As frmDayBook = CType(Open("DayBook"), frmDayBook)
                      report.SetParam(New ParamDayBook With {.FromDate = New Date(2026, 12, 15), .ToDate = New Date(2026, 12, 15)})
@@ -100,7 +100,7 @@ Public Class ReportsR1Tests
     End Sub
 
     <Fact>
-    Public Sub R2BankReconciliationListsTheBankLedgersLinesOfThePeriod()
+    Public Sub BankReconciliationListsTheBankLedgersLinesOfThePeriod()
         WithMain(Sub(main)
                      Dim report As IReportForm = CType(Open("BankReconcilation"), IReportForm)
                      report.SetParam(New ParamDayBook With {.FromDate = New Date(2026, 12, 1), .ToDate = New Date(2026, 12, 31)})
@@ -121,7 +121,7 @@ Public Class ReportsR1Tests
     End Sub
 
     <Fact>
-    Public Sub R14ColumnarRegisterHasAColumnPerLedgerWithItsTotal()
+    Public Sub ColumnarRegisterHasAColumnPerLedgerWithItsTotal()
         WithMain(Sub(main)
                      Dim report As Form = Open("ColumnarRegister")
                      Customize(main, Sub(dlg) Period(dlg, New Date(2026, 12, 1), New Date(2026, 12, 31)))
@@ -144,7 +144,7 @@ Public Class ReportsR1Tests
     End Sub
 
     <Fact>
-    Public Sub R6LedgerMonthlySummaryF12ChangesItsLedgerAndPeriod()
+    Public Sub LedgerMonthlySummaryF12ChangesItsLedgerAndPeriod()
         WithMain(Sub(main)
                      Dim report As Form = Open("LedgerMonthlySummary")
                      Customize(main, Sub(dlg)
@@ -159,7 +159,7 @@ Public Class ReportsR1Tests
     End Sub
 
     <Fact>
-    Public Sub R9ProfitAndLossListsIncomeAndExpenseGroupsAndTheNettProfit()
+    Public Sub ProfitAndLossListsIncomeAndExpenseGroupsAndTheNettProfit()
         WithMain(Sub(main)
                      Dim report As Form = Open("PL")
                      Customize(main, Sub(dlg) Period(dlg, New Date(2026, 12, 1), New Date(2026, 12, 31)))
@@ -169,7 +169,7 @@ Public Class ReportsR1Tests
     End Sub
 
     <Fact>
-    Public Sub R12TrialBalanceF12ChangesTheDateItIsDrawnUpTo()
+    Public Sub TrialBalanceF12ChangesTheDateItIsDrawnUpTo()
         ' The ledgers' opening balances as the ledger screen keeps them: Cash 1000 Dr, Capital 1000 Cr (BalanceType 1).
         db.Execute("ReportCo", "UPDATE LEDGER SET OpeningBalance = 1000, BalanceType = CASE WHEN Name = 'Capital' THEN 1 ELSE 0 END WHERE Name IN ('Cash', 'Capital')")
         Try

@@ -27,7 +27,7 @@ Public Class ReportsR24MoreTests
     End Sub
 
     <Fact>
-    Public Sub R25StockQueryShowsTheItemsClosingStockAndItsOptionsPickAnother()
+    Public Sub StockQueryShowsTheItemsClosingStockAndItsOptionsPickAnother()
         ' Gadget B under Finished Product, as the stock item screen stores it.
         ReportsR24Tests.db.Execute("StockCo", "UPDATE tblStockItem SET Parentgroupid = (SELECT StockGroupID FROM StockGroup WHERE Name = 'Finished Product') WHERE Name = 'Gadget B' AND Parentgroupid IS NULL")
         ReportsR24Tests.WithMain(Sub(main)
@@ -48,7 +48,7 @@ Public Class ReportsR24MoreTests
     End Sub
 
     <Fact>
-    Public Sub R27ItemMovementListsSuppliersAndBuyersAndF12SetsThePeriod()
+    Public Sub ItemMovementListsSuppliersAndBuyersAndF12SetsThePeriod()
         ReportsR24Tests.WithMain(Sub(main)
                                      Dim report As Form = ReportsR24Tests.Open("ItemMovementAnalysis")
                                      Assert.Equal("Item Movement Analysis: Gadget B", report.Text)
@@ -61,7 +61,7 @@ Public Class ReportsR24MoreTests
     End Sub
 
     <Fact>
-    Public Sub R24OrderSummaryListsWhatOrdersStillBringInAndTakeOut()
+    Public Sub OrderSummaryListsWhatOrdersStillBringInAndTakeOut()
         ReportsR24Tests.WithMain(Sub(main)
                                      Dim report As Form = ReportsR24Tests.Open("OrderSummary")
                                      Assert.Equal({"Gadget B 6.00 100.00 600.00", "Widget A 10.00 80.00 800.00"}, ReportsR24Tests.Rows(Grid(report, "grd"), 1, 2, 3, 4, 5, 6, 7))
@@ -70,7 +70,7 @@ Public Class ReportsR24MoreTests
     End Sub
 
     <Fact>
-    Public Sub R32OrderDetailsListsOrdersStillPendingAndF12PicksTheParts()
+    Public Sub OrderDetailsListsOrdersStillPendingAndF12PicksTheParts()
         ReportsR24Tests.WithMain(Sub(main)
                                      Dim report As Form = ReportsR24Tests.Open("OrderDetails")
                                      Dim cols As Integer() = {2, 6, 7, 8, 12, 13, 14, 15}
@@ -85,7 +85,7 @@ Public Class ReportsR24MoreTests
     End Sub
 
     <Fact>
-    Public Sub R28GroupAnalysisSumsTheItemsOfEachStockGroupAndF12NarrowsIt()
+    Public Sub GroupAnalysisSumsTheItemsOfEachStockGroupAndF12NarrowsIt()
         ' The stock group as the Excel stock item import writes it (013 ImportStockItem).
         ReportsR24Tests.db.Execute("StockCo", "UPDATE tblStockItem SET StockGroupName = 'Hardware' WHERE Name = 'Widget A'")
         ' And as the stock item screen stores it (013 StockItem.ParentGroupID).
@@ -137,7 +137,7 @@ Public Class ReportsR24MoreTests
     End Sub
 
     <Fact>
-    Public Sub R26ItemMonthlySummaryShowsEachMonthsMovementAndF12SetsThePeriod()
+    Public Sub ItemMonthlySummaryShowsEachMonthsMovementAndF12SetsThePeriod()
         ReportsR24Tests.WithMain(Sub(main)
                                      OpenGalleryEntry(Of BELMEVEL.UI.ReportForm)(main, Keys.Alt Or Keys.R, "StockItemMonthlySummary")
                                      Dim report As Form = main.MdiChildren.OfType(Of frmStockItemMonthlySummary)().Single()
@@ -151,7 +151,7 @@ Public Class ReportsR24MoreTests
     End Sub
 
     <Fact>
-    Public Sub R26OpensWithNoMonthsInACompanyWithoutStockItems()
+    Public Sub ItemMonthlySummaryOpensWithNoMonthsInACompanyWithoutStockItems()
         ReportsR24Tests.db.CreateCompanyDatabase("NoItemsCo")
         ScreenDriving.WithMain(Sub(main)
                                    OpenGalleryEntry(Of BELMEVEL.UI.ReportForm)(main, Keys.Alt Or Keys.R, "StockItemMonthlySummary")
@@ -160,7 +160,7 @@ Public Class ReportsR24MoreTests
     End Sub
 
     <Fact>
-    Public Sub R30StockAgeingSplitsTheStockOnHandByAgeFirstInFirstOut()
+    Public Sub StockAgeingSplitsTheStockOnHandByAgeFirstInFirstOut()
         ReportsR24Tests.WithMain(Sub(main)
                                      Dim report As Form = ReportsR24Tests.Open("StockAgeing")
                                      CType(report, IReportForm).SetParam(New ParamNewStockAgeingAnalysis With {.EndDate = New Date(2027, 1, 31)})
@@ -175,14 +175,14 @@ Public Class ReportsR24MoreTests
 
     ''' <summary>R42 duty payable (a printed report) shows its page in its preview, with the report's heading drawn, and the preview's own Close ends it.</summary>
     <Fact>
-    Public Sub R42DutyPayableShowsItsPageInAPreviewThatClosesFromItself()
+    Public Sub DutyPayableShowsItsPageInAPreviewThatClosesFromItself()
         Dim inked As Integer = InkedInPreview("DutyPayableReport", 0, 2)
         Assert.True(inked > 500, "the page shows no report: " & inked)
     End Sub
 
     ''' <summary>Duty payable to central excise (a printed report) draws its form's headings, rows and tables below the page's title line in its preview.</summary>
     <Fact>
-    Public Sub R42DutyPayableToCentralExciseDrawsItsFormInItsPreview()
+    Public Sub DutyPayableToCentralExciseDrawsItsFormInItsPreview()
         Dim inked As Integer = InkedInPreview("DutyPayableToCentralExcise", 1, 4)
         Assert.True(inked > 2000, "the page shows no form below its title: " & inked)
     End Sub
@@ -209,7 +209,7 @@ Public Class ReportsR24MoreTests
     End Function
 
     <Fact>
-    Public Sub R42ExciseStockRegisterListsTheItemsReceiptsAndIssuesAndF12PicksTheItem()
+    Public Sub ExciseStockRegisterListsTheItemsReceiptsAndIssuesAndF12PicksTheItem()
         ReportsR24Tests.WithMain(Sub(main)
                                      Dim report As Form = ReportsR24Tests.Open("ExciseStockRegister")
                                      Assert.Equal("Excise Stock Register: Gadget B", report.Text)
@@ -226,7 +226,7 @@ Public Class ReportsR24MoreTests
     End Sub
 
     <Fact>
-    Public Sub R46TheBillsReceivablesLedgerGetsAnOutstandingLetter()
+    Public Sub TheBillsReceivablesLedgerGetsAnOutstandingLetter()
         Dim sale As Integer = CInt(ReportsR24Tests.db.Query("StockCo", "SELECT VouchersID FROM Vouchers WHERE VoucherNumber = 'S-1'").Rows(0)(0))
         ReportsR24Tests.db.ExecuteWith("StockCo", "DELETE FROM BillAllocations WHERE Name = 'S-1'")
         ReportsR24Tests.db.ExecuteWith("StockCo", "INSERT INTO BillAllocations (VouchersID, Name, BillType, Amount, BillDate, LedgerID) VALUES (@p0, 'S-1', 1, 720, '2026-12-10', @p1)", sale, ReportsR24Tests.Ids("Customer Alpha"))

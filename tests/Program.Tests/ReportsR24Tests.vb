@@ -117,7 +117,7 @@ Public Class ReportsR24Tests
     End Function
 
     <Fact>
-    Public Sub R29StockVouchersRunTheItemsClosingAndF12PicksTheItem()
+    Public Sub StockVouchersRunTheItemsClosingAndF12PicksTheItem()
         WithMain(Sub(main)
                      Dim report As Form = Open("StockVouchers")
                      Dim grd As Syncfusion.Windows.Forms.Grid.GridControl = CType(Field(report, "Grd"), Syncfusion.Windows.Forms.Grid.GridControl)
@@ -133,7 +133,7 @@ Public Class ReportsR24Tests
     End Sub
 
     <Fact>
-    Public Sub R31ReOrderStatusNetsClosingStockWithPendingOrders()
+    Public Sub ReOrderStatusNetsClosingStockWithPendingOrders()
         WithMain(Sub(main)
                      Dim report As Form = Open("ReOrderStatus")
                      Assert.Equal("Re-Order Status", report.Text)
@@ -146,7 +146,7 @@ Public Class ReportsR24Tests
     End Sub
 
     <Fact>
-    Public Sub R33PendingBillsListTheNotesNotYetBilled()
+    Public Sub PendingBillsListTheNotesNotYetBilled()
         WithMain(Sub(main)
                      Dim report As Form = Open("SalesPurchaseBillsPending")
                      Dim grd As Syncfusion.Windows.Forms.Grid.GridControl = CType(Field(report, "grd"), Syncfusion.Windows.Forms.Grid.GridControl)
@@ -157,7 +157,7 @@ Public Class ReportsR24Tests
     End Sub
 
     <Fact>
-    Public Sub R34MaterialConsumptionValuesWhatWentOutAtAverageCost()
+    Public Sub MaterialConsumptionValuesWhatWentOutAtAverageCost()
         WithMain(Sub(main)
                      Dim report As Form = Open("MaterialConsumptionSummary")
                      Dim grd As Syncfusion.Windows.Forms.Grid.GridControl = CType(Field(report, "grd"), Syncfusion.Windows.Forms.Grid.GridControl)
@@ -185,7 +185,7 @@ Public Class ReportsR24Tests
     End Sub
 
     <Fact>
-    Public Sub R44AReportIsFilteredEmailedAndPrintedToPreview()
+    Public Sub AReportIsFilteredEmailedAndPrintedToPreview()
         WithMain(Sub(main)
                      Dim report As BaseReports = CType(Open("StockVouchers"), BaseReports)
                      Answer(Of DlgFilter)(AddressOf report.Filter, Sub(dlg)
@@ -242,7 +242,7 @@ Public Class ReportsR24Tests
     End Sub
 
     <Fact>
-    Public Sub R45YearEndCarriesClosingBalancesIntoTheNextPeriod()
+    Public Sub YearEndCarriesClosingBalancesIntoTheNextPeriod()
         db.CreateCompanyDatabase("StockCo2027")
         WithMain(Sub(main)
                      Dim timer As New Timer With {.Interval = 100}
@@ -297,7 +297,7 @@ Public Class ReportsR24Tests
     End Sub
 
     <Fact>
-    Public Sub R46TheDayBooksLedgerGetsAConfirmationLetter()
+    Public Sub TheDayBooksLedgerGetsAConfirmationLetter()
         WithMain(Sub(main)
                      Dim report As BaseReports = CType(Open("DayBook"), BaseReports)
                      report.SetParam(New ParamDayBook With {.FromDate = New Date(2026, 12, 1), .ToDate = New Date(2026, 12, 31), .LedgerCriteriaID = Ids("Customer Alpha")})

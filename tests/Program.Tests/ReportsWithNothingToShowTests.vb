@@ -18,7 +18,7 @@ Public Class ReportsWithNothingToShowTests
     End Sub
 
     <Fact>
-    Public Sub R7CostCentreBreakupF12OpensItsOptionsAndKeepsThem()
+    Public Sub CostCentreBreakupF12OpensItsOptionsAndKeepsThem()
         FromGallery("CostCentreBreakup", Sub(main, report)
                                              ReportsR24Tests.Customize(main, Sub(dlg) CType(Field(dlg, "chkDetailed"), CheckBox).Checked = True)
                                              ReportsR24Tests.Customize(main, Sub(dlg) Assert.True(CType(Field(dlg, "chkDetailed"), CheckBox).Checked))
@@ -26,12 +26,12 @@ Public Class ReportsWithNothingToShowTests
     End Sub
 
     <Fact>
-    Public Sub R4LedgerInterestOpensWithNoLedgerWhenNoneHasInterestOn()
+    Public Sub LedgerInterestOpensWithNoLedgerWhenNoneHasInterestOn()
         FromGallery("LedgerInterest", Sub(main, report) Assert.Equal("Interest: ", report.Text))
     End Sub
 
     <Fact>
-    Public Sub R53SerialNumberHistoryF12OpensItsOptionsWithNoSerialNumberInTheBooksAndKeepsItsTicks()
+    Public Sub SerialNumberHistoryF12OpensItsOptionsWithNoSerialNumberInTheBooksAndKeepsItsTicks()
         Dim tick As Func(Of Form, String, CheckBox) = Function(dlg, name) CType(Field(dlg, name), CheckBox)
         FromGallery("SerialNumberHistory", Sub(main, report)
                                                ReportsR24Tests.Customize(main, Sub(dlg)
@@ -44,7 +44,7 @@ Public Class ReportsWithNothingToShowTests
     End Sub
 
     <Fact>
-    Public Sub R41CertificatesBoxesShowBesideTheGridTakeADateAndAltWClosesIt()
+    Public Sub CertificatesBoxesShowBesideTheGridTakeADateAndAltWClosesIt()
         FromGallery("Certificates", Sub(main, report)
                                         Dim grid As Control = CType(Field(report, "Grd"), Control)
                                         Dim issueDate As TextBox = CType(Field(report, "txtCertificateIssueDate"), TextBox)

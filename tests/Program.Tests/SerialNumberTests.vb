@@ -88,7 +88,7 @@ Public Class SerialNumberTests
                                   End Sub)
     End Sub
     <Fact>
-    Public Sub R36SerialNumberDetailsListTheSavedSerialNumbersAndF12PicksTheItem()
+    Public Sub SerialNumberDetailsListTheSavedSerialNumbersAndF12PicksTheItem()
         db.Execute("HomeCo", "INSERT INTO LEDGER (Name) VALUES ('Report Buyer')", "INSERT INTO LEDGER (Name, ParentID) VALUES ('Report Sales', 230)",
                    "INSERT INTO tblStockItem (Name, TrackSerialNumbers) VALUES ('Tablet SN', 1), ('Watch SN', 1)")
         Dim ids As Dictionary(Of String, Integer) = db.Query("HomeCo", "SELECT ID, Name FROM LEDGER WHERE Name LIKE 'Report %' UNION ALL SELECT ID, Name FROM tblStockItem WHERE Name IN ('Tablet SN', 'Watch SN')").Rows.Cast(Of DataRow)().ToDictionary(Function(r) CStr(r("Name")), Function(r) CInt(r("ID")))

@@ -60,7 +60,7 @@ Public Class TransferAnalysisTests
     End Sub
 
     <Fact>
-    Public Sub R35TransferAnalysisShowsAJournalTypesProductionAndConsumptionAndF12PicksThem()
+    Public Sub TransferAnalysisShowsAJournalTypesProductionAndConsumptionAndF12PicksThem()
         WithMain(Sub(main)
                      Dim report As Form = ReportsR24Tests.Open("TransferAnalysis")
                      Assert.Equal("Transfer Analysis: Stock Journal", report.Text)
@@ -83,7 +83,7 @@ Public Class TransferAnalysisTests
     End Sub
 
     <Fact>
-    Public Sub R35LedgerAnalysisShowsWhatALedgerBoughtAndSoldAndF12PicksAnother()
+    Public Sub LedgerAnalysisShowsWhatALedgerBoughtAndSoldAndF12PicksAnother()
         WithMain(Sub(main)
                      Dim report As Form = ReportsR24Tests.Open("LedgerAnalysis")
                      Assert.Equal("Ledger Analysis: Cotton Purchases", report.Text)
