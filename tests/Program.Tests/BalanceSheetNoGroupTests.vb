@@ -1,5 +1,5 @@
-''' <summary>The balance sheet (R8) when a ledger with vouchers has no group (ReportCo, see ReportsR1Tests).</summary>
-Partial Public Class ReportsR1Tests
+''' <summary>The balance sheet (R8) when a ledger with vouchers has no group (ReportCo, see AccountReportsTests).</summary>
+Partial Public Class AccountReportsTests
 
     <Fact>
     Public Sub BalanceSheetLeavesOutALedgerWithNoGroup()

@@ -1,18 +1,18 @@
 Imports BELMEVEL
 Imports BELMEVEL.Reports
 
-''' <summary>R26 stock item monthly summary over StockCo (see ReportsR24Tests): F12's open item list shows the names.</summary>
+''' <summary>R26 stock item monthly summary over StockCo (see InventoryReportsTests): F12's open item list shows the names.</summary>
 <Collection("Company")>
 Public Class ItemMonthlySummaryListTextTests
     Public Sub New(ByVal fixture As CompanyDatabaseFixture)
-        Dim company As New ReportsR24Tests(fixture)
+        Dim company As New InventoryReportsTests(fixture)
     End Sub
 
     <Fact>
     Public Sub ItemMonthlySummaryF12ItemListRowsHoldTheItemNames()
-        ReportsR24Tests.WithMain(Sub(main)
+        InventoryReportsTests.WithMain(Sub(main)
                                      OpenGalleryEntry(Of BELMEVEL.UI.ReportForm)(main, Keys.Alt Or Keys.R, "StockItemMonthlySummary")
-                                     ReportsR24Tests.Customize(main, Sub(dlg)
+                                     InventoryReportsTests.Customize(main, Sub(dlg)
                                                                          Dim box As ComboBox = CType(Field(dlg, "cboStockItemName"), ComboBox)
                                                                          Assert.Equal("Widget A", box.GetItemText(box.Items(1)))
                                                                          ' The open list draws a row as Mono does: the item's text in a row of the box's item height, whole lines only.

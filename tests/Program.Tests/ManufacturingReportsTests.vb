@@ -39,7 +39,7 @@ Public Class ManufacturingReportsTests
                                       End Using
                                       messages.AddRange(VoucherJobsTests.Answering(Sub(box) box.Close(),
                                                                                    Sub()
-                                                                                       Using report As Form = ReportsR24Tests.Open("MfgOrderComparision")
+                                                                                       Using report As Form = InventoryReportsTests.Open("MfgOrderComparision")
                                                                                            Application.DoEvents()
                                                                                            Dim tv As DevExpress.XtraTreeList.TreeList = CType(Field(report, "tv"), DevExpress.XtraTreeList.TreeList)
                                                                                            Assert.Equal({"OrderNumber", "VouchersDate", "StockItemName", "Quantity", "ProducedQuantity", "ProducedAmount"}, tv.Columns.Cast(Of DevExpress.XtraTreeList.Columns.TreeListColumn)().Select(Function(c) c.Caption).ToArray())

@@ -44,13 +44,13 @@ Public Class OrderEntryTests
                                    EnterSale(main, "Sales Order", "260", "Order Widget", "4", "50", "Order Gadget", "2", "30")
                                    EnterSale(main, "Delivery Note", "150", "Order Widget", "3", "50")
 
-                                   Dim summary As Form = ReportsR24Tests.Open("OrderSummary")
-                                   Assert.Contains("Order Widget 4.00 50.00 200.00", ReportsR24Tests.Rows(CType(Field(summary, "grd"), Syncfusion.Windows.Forms.Grid.GridControl), 1, 2, 3, 4, 5, 6, 7))
-                                   Dim details As Form = ReportsR24Tests.Open("OrderDetails")
-                                   Assert.Contains("Order Gadget 30-Nov-2026 Order Buyer 2.00 2.00 30.00 60.00", ReportsR24Tests.Rows(CType(Field(details, "grd"), Syncfusion.Windows.Forms.Grid.GridControl), 2, 6, 8, 12, 13, 14, 15))
-                                   Dim pending As Form = ReportsR24Tests.Open("SalesPurchaseBillsPending")
+                                   Dim summary As Form = InventoryReportsTests.Open("OrderSummary")
+                                   Assert.Contains("Order Widget 4.00 50.00 200.00", InventoryReportsTests.Rows(CType(Field(summary, "grd"), Syncfusion.Windows.Forms.Grid.GridControl), 1, 2, 3, 4, 5, 6, 7))
+                                   Dim details As Form = InventoryReportsTests.Open("OrderDetails")
+                                   Assert.Contains("Order Gadget 30-Nov-2026 Order Buyer 2.00 2.00 30.00 60.00", InventoryReportsTests.Rows(CType(Field(details, "grd"), Syncfusion.Windows.Forms.Grid.GridControl), 2, 6, 8, 12, 13, 14, 15))
+                                   Dim pending As Form = InventoryReportsTests.Open("SalesPurchaseBillsPending")
                                    CType(pending, IReportForm).SetParam(New ParamSalesPurchaseBillsPending With {.IsSalesPending = True})
-                                   Assert.Contains("Order Widget Order Buyer 3 3 50 150", ReportsR24Tests.Rows(CType(Field(pending, "grd"), Syncfusion.Windows.Forms.Grid.GridControl), 8, 9, 13, 14, 15, 16))
+                                   Assert.Contains("Order Widget Order Buyer 3 3 50 150", InventoryReportsTests.Rows(CType(Field(pending, "grd"), Syncfusion.Windows.Forms.Grid.GridControl), 8, 9, 13, 14, 15, 16))
                                End Sub)
     End Sub
 End Class

@@ -20,8 +20,8 @@ Public Class ReportsWithNothingToShowTests
     <Fact>
     Public Sub CostCentreBreakupF12OpensItsOptionsAndKeepsThem()
         FromGallery("CostCentreBreakup", Sub(main, report)
-                                             ReportsR24Tests.Customize(main, Sub(dlg) CType(Field(dlg, "chkDetailed"), CheckBox).Checked = True)
-                                             ReportsR24Tests.Customize(main, Sub(dlg) Assert.True(CType(Field(dlg, "chkDetailed"), CheckBox).Checked))
+                                             InventoryReportsTests.Customize(main, Sub(dlg) CType(Field(dlg, "chkDetailed"), CheckBox).Checked = True)
+                                             InventoryReportsTests.Customize(main, Sub(dlg) Assert.True(CType(Field(dlg, "chkDetailed"), CheckBox).Checked))
                                          End Sub)
     End Sub
 
@@ -34,12 +34,12 @@ Public Class ReportsWithNothingToShowTests
     Public Sub SerialNumberHistoryF12OpensItsOptionsWithNoSerialNumberInTheBooksAndKeepsItsTicks()
         Dim tick As Func(Of Form, String, CheckBox) = Function(dlg, name) CType(Field(dlg, name), CheckBox)
         FromGallery("SerialNumberHistory", Sub(main, report)
-                                               ReportsR24Tests.Customize(main, Sub(dlg)
+                                               InventoryReportsTests.Customize(main, Sub(dlg)
                                                                                    Assert.Equal(-1, CType(Field(dlg, "cboSerialNo"), ComboBox).SelectedIndex)
                                                                                    tick(dlg, "CheckBox1").Checked = True
                                                                                    tick(dlg, "CheckBox2").Checked = True
                                                                                End Sub)
-                                               ReportsR24Tests.Customize(main, Sub(dlg) Assert.Equal({True, True}, {tick(dlg, "CheckBox1").Checked, tick(dlg, "CheckBox2").Checked}))
+                                               InventoryReportsTests.Customize(main, Sub(dlg) Assert.Equal({True, True}, {tick(dlg, "CheckBox1").Checked, tick(dlg, "CheckBox2").Checked}))
                                            End Sub)
     End Sub
 

@@ -110,26 +110,26 @@ Public Class SerialNumberTests
                                       v.Save()
 
                                       main.Show()
-                                      Dim report As Form = ReportsR24Tests.Open("SerialNumberDetails")
+                                      Dim report As Form = InventoryReportsTests.Open("SerialNumberDetails")
                                       Dim grd As Syncfusion.Windows.Forms.Grid.GridControl = CType(Field(report, "grd"), Syncfusion.Windows.Forms.Grid.GridControl)
-                                      Dim mine = Function() ReportsR24Tests.Rows(grd, 1, 2, 3, 4, 7, 11, 12).Where(Function(r) r.Contains("SN-R")).ToArray()
+                                      Dim mine = Function() InventoryReportsTests.Rows(grd, 1, 2, 3, 4, 7, 11, 12).Where(Function(r) r.Contains("SN-R")).ToArray()
                                       ' Each serial number is one unit of its line: its share of the line's amount.
                                       Assert.Equal({"Tablet SN T-1 12-Dec-2026 Report Buyer SN-R 300.00 300.00", "Tablet SN T-2 12-Dec-2026 Report Buyer SN-R 300.00 300.00", "Watch SN W-1 12-Dec-2026 Report Buyer SN-R 400.00 400.00"}, mine())
-                                      ReportsR24Tests.Customize(main, Sub(dlg) CType(Field(dlg, "cboStockItem"), BELMEVEL.UI.Controls.AutoCompleteCombo).SelectedValue = ids("Watch SN"))
+                                      InventoryReportsTests.Customize(main, Sub(dlg) CType(Field(dlg, "cboStockItem"), BELMEVEL.UI.Controls.AutoCompleteCombo).SelectedValue = ids("Watch SN"))
                                       Assert.Equal({"Watch SN W-1 12-Dec-2026 Report Buyer SN-R 400.00 400.00"}, mine())
                                       report.Close()
 
                                       ' The history from the gallery is of one serial number (the first in the books), as its title says.
-                                      Dim history As Form = ReportsR24Tests.Open("SerialNumberHistory")
+                                      Dim history As Form = InventoryReportsTests.Open("SerialNumberHistory")
                                       Dim serial As String = history.Text.Substring("Serial Number History: ".Length)
-                                      Assert.Equal(CInt(db.Query("HomeCo", "SELECT COUNT(*) FROM BatchSerialNumbers WHERE Name = '" & serial & "'").Rows(0)(0)), ReportsR24Tests.Rows(CType(Field(history, "grd"), Syncfusion.Windows.Forms.Grid.GridControl), 1).Length)
+                                      Assert.Equal(CInt(db.Query("HomeCo", "SELECT COUNT(*) FROM BatchSerialNumbers WHERE Name = '" & serial & "'").Rows(0)(0)), InventoryReportsTests.Rows(CType(Field(history, "grd"), Syncfusion.Windows.Forms.Grid.GridControl), 1).Length)
                                       ' F12 lists the item's serial numbers; the one picked is the history shown.
-                                      ReportsR24Tests.Customize(main, Sub(dlg)
+                                      InventoryReportsTests.Customize(main, Sub(dlg)
                                                                           CType(Field(dlg, "cboStockItem"), BELMEVEL.UI.Controls.AutoCompleteCombo).SelectedValue = ids("Tablet SN")
                                                                           CType(Field(dlg, "cboSerialNo"), BELMEVEL.UI.Controls.AutoCompleteCombo).SelectedValue = "T-2"
                                                                       End Sub)
                                       Assert.Equal("Serial Number History: T-2", history.Text)
-                                      Assert.Equal({"12-Dec-2026 Report Buyer SN-R 300.00"}, ReportsR24Tests.Rows(CType(Field(history, "grd"), Syncfusion.Windows.Forms.Grid.GridControl), 1, 2, 5, 11))
+                                      Assert.Equal({"12-Dec-2026 Report Buyer SN-R 300.00"}, InventoryReportsTests.Rows(CType(Field(history, "grd"), Syncfusion.Windows.Forms.Grid.GridControl), 1, 2, 5, 11))
                                       history.Close()
                                   End Sub)
     End Sub

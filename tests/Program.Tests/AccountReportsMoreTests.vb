@@ -2,11 +2,11 @@ Imports BELMEVEL
 Imports BELMEVEL.Reports
 
 ''' <summary>
-''' More of reports R1-R23 over ReportCo (see ReportsR1Tests for its vouchers). As at 31-Dec-2026:
+''' More of reports R1-R23 over ReportCo (see AccountReportsTests for its vouchers). As at 31-Dec-2026:
 ''' Capital Cr 50000, Cash Dr 21000, State Bank Dr 27000, Ravi Dr 8000, Furniture Dr 7000,
 ''' Mehta Dr 4000 (a creditor paid in advance), Rent Dr 3000, Sales Cr 20000: profit 17000.
 ''' </summary>
-Partial Public Class ReportsR1Tests
+Partial Public Class AccountReportsTests
 
     <Fact>
     Public Sub BalanceSheetBalancesLiabilitiesAndProfitWithAssets()
@@ -273,10 +273,10 @@ Partial Public Class ReportsR1Tests
 End Class
 
 ''' <summary>
-''' The stock reports of R1-R23 over StockCo (see ReportsR24Tests for its items and vouchers). To
+''' The stock reports of R1-R23 over StockCo (see InventoryReportsTests for its items and vouchers). To
 ''' 15-Dec-2026: Widget A 20 @ 40 + 10 @ 50 in, 4 out; Gadget B 10 @ 90 + 5 @ 100 in, 2 out.
 ''' </summary>
-Partial Public Class ReportsR24Tests
+Partial Public Class InventoryReportsTests
 
     <Fact>
     Public Sub StockSummaryValuesTheClosingStockByTheChosenMethod()

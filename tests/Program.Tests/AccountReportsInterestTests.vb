@@ -1,8 +1,8 @@
 ﻿Imports BELMEVEL
 Imports BELMEVEL.Reports
 
-''' <summary>Report R4, ledger and group interest, over ReportCo (see ReportsR1Tests for its vouchers).</summary>
-Partial Public Class ReportsR1Tests
+''' <summary>Report R4, ledger and group interest, over ReportCo (see AccountReportsTests for its vouchers).</summary>
+Partial Public Class AccountReportsTests
 
     ''' <summary>
     ''' Ravi Traders at 18 % on 365-day years, with an opening balance of 2000 Dr: 2000 Dr from 1-Dec-2026,

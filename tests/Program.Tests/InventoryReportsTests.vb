@@ -12,7 +12,7 @@ Imports DRADEREL
 ''' January 2027, not billed: delivery note 3 Widget A @ 80, receipt note 2 Gadget B @ 100.
 ''' </summary>
 <Collection("Company")>
-Public Class ReportsR24Tests
+Public Class InventoryReportsTests
     Friend Shared ReadOnly Setup As New Lazy(Of Boolean)(AddressOf CreateCompany)
     Friend Shared db As CompanyDatabaseFixture
     Friend Shared ReadOnly Ids As New Dictionary(Of String, Integer)

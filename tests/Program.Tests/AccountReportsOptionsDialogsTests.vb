@@ -2,10 +2,10 @@ Imports BELMEVEL
 Imports BELMEVEL.Reports
 
 ''' <summary>
-''' The options dialogs of reports R1-R23 over ReportCo (see ReportsR1Tests for its ledgers and
+''' The options dialogs of reports R1-R23 over ReportCo (see AccountReportsTests for its ledgers and
 ''' vouchers): what they list, what they take, and the options they show again.
 ''' </summary>
-Partial Public Class ReportsR1Tests
+Partial Public Class AccountReportsTests
 
     <Fact>
     Public Sub BalanceSheetF12ShowsTheValuationTypeChosenLastTime()

@@ -8,7 +8,7 @@ Imports DRADEREL
 ''' groups, ledgers, and vouchers saved through 007's voucher classes. Totals below are worked by hand.
 ''' </summary>
 <Collection("Company")>
-Public Class ReportsR1Tests
+Public Class AccountReportsTests
     Private Shared ReadOnly Setup As New Lazy(Of Boolean)(AddressOf CreateCompany)
     Private Shared db As CompanyDatabaseFixture
     Private Shared ReadOnly Ledger As New Dictionary(Of String, Integer)
@@ -68,12 +68,12 @@ Public Class ReportsR1Tests
 
     ''' <summary>Presses F12 on the main window and answers the options dialog that opens with answer.</summary>
     Private Shared Sub Customize(ByVal main As Form, ByVal answer As Action(Of BaseDlgReportCustomize))
-        ReportsR24Tests.Customize(main, Sub(dlg) answer(CType(dlg, BaseDlgReportCustomize)))
+        InventoryReportsTests.Customize(main, Sub(dlg) answer(CType(dlg, BaseDlgReportCustomize)))
     End Sub
 
     ''' <summary>Sets the options dialog's period (its date tab).</summary>
     Private Shared Sub Period(ByVal dlg As BaseDlgReportCustomize, ByVal from As Date, ByVal upTo As Date)
-        ReportsR24Tests.Period(dlg, from, upTo)
+        InventoryReportsTests.Period(dlg, from, upTo)
     End Sub
 
     ''' <summary>The report's grid of that name.</summary>
