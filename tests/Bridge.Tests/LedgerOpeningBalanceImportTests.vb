@@ -2,7 +2,7 @@ Imports System.IO
 Imports BELMEVEL.Bridge
 Imports Xunit
 
-''' <summary>O2: a Tally ledger's OPENINGBALANCE arrives as the ledger's opening balance (Dr positive).</summary>
+''' <summary>A Tally ledger's OPENINGBALANCE arrives as the ledger's opening balance (Dr positive).</summary>
 Public Class LedgerOpeningBalanceImportTests
     Implements IClassFixture(Of CompanyDatabase)
 

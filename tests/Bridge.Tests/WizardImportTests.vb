@@ -5,7 +5,7 @@ Imports BELMEVEL.Bridge
 Imports Xunit
 
 ''' <summary>
-''' O2 the wizard's Update step: a master file that is not well-formed XML is refused with its
+''' The wizard's Update step: a master file that is not well-formed XML is refused with its
 ''' reason and writes nothing; a Tally master file brings its stock categories, price levels and
 ''' cost centre classes, and the year-start date becomes the company's financial year start.
 ''' </summary>

@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 Imports System.IO
 
 ''' <summary>
-''' P4 backup and restore of a company database through SQLExpressHelper (SMO) on the server the
+''' Backup and restore of a company database through SQLExpressHelper (SMO) on the server the
 ''' program's setting names.
 ''' </summary>
 <Collection("Database")>

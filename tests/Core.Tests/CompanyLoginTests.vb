@@ -1,7 +1,7 @@
 Imports BELMEVEL.UI
 
 ''' <summary>
-''' P1 start: opening a company with a user's credentials, as the program's CompanyCollection
+''' Start: opening a company with a user's credentials, as the program's CompanyCollection
 ''' does it against the company database (Users, CompanyFeatures, gemSecurity).
 ''' </summary>
 <Collection("Database")>
@@ -79,7 +79,7 @@ Public Class CompanyLoginTests
     End Sub
 
     ''' <summary>
-    ''' P5: security per window from gemSecurity.
+    ''' Security per window from gemSecurity.
     ''' </summary>
     <Fact>
     Public Sub SecurityFollowsTheWindowsLevelInGemSecurity()

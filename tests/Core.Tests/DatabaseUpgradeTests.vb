@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
 ''' <summary>
-''' P10 upgrade helpers on the database stand-in: a table copied from another company database,
+''' Upgrade helpers on the database stand-in: a table copied from another company database,
 ''' and the closing-stock lines copied from the inventory lines.
 ''' </summary>
 <Collection("Database")>

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports BELMEVEL.UI
 
 ''' <summary>
-''' P1 login: DlgLogin checks the typed user against Users and the single session against
+''' Login: DlgLogin checks the typed user against Users and the single session against
 ''' tblActiveUsers of the company database.
 ''' </summary>
 <Collection("Database")>

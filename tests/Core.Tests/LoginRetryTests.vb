@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports BELMEVEL.UI
 
-''' <summary>P1 login: a wrong password is refused and the user tries again in the same dialog.</summary>
+''' <summary>Login: a wrong password is refused and the user tries again in the same dialog.</summary>
 <Collection("Database")>
 Public Class LoginRetryTests
 

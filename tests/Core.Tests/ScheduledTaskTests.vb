@@ -1,5 +1,5 @@
 ''' <summary>
-''' P8 scheduled tasks: the reminders stored with the company (Tasks, Triggers) and the check the
+''' Scheduled tasks: the reminders stored with the company (Tasks, Triggers) and the check the
 ''' main window's timer runs each minute.
 ''' </summary>
 <Collection("Database")>

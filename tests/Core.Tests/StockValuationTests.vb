@@ -2,7 +2,7 @@ Imports BELMEVEL.StockValuation
 Imports BELMEVEL.Reports.Collection
 
 ''' <summary>
-''' P11 stock valuation: the company's stock movements (StockVouchers) valued by a method and
+''' Stock valuation: the company's stock movements (StockVouchers) valued by a method and
 ''' grouped by item in the grouping engine, giving the closing stock.
 ''' </summary>
 <Collection("Database")>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' P12 tax settings: the FBT, TCS, service-tax and TDS details saved in a company made from the program's schema
+''' Tax settings: the FBT, TCS, service-tax and TDS details saved in a company made from the program's schema
 ''' script come back on load.
 ''' </summary>
 <Collection("Database")>

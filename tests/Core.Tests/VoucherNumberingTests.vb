@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
 ''' <summary>
-''' P10 voucher renumbering: a voucher type's vouchers numbered afresh in date order with the
+''' Voucher renumbering: a voucher type's vouchers numbered afresh in date order with the
 ''' type's prefix, width and suffix.
 ''' </summary>
 <Collection("Database")>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The maintenance look-ups (V17) against the open company's database.
+''' The maintenance look-ups against the open company's database.
 ''' </summary>
 <Collection("Database")>
 Public Class MaintenanceQueryTests

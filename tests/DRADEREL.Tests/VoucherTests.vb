@@ -1,6 +1,6 @@
 ''' <summary>
-''' A voucher saved to, loaded from and deleted in the company database (V1), and written to and
-''' read from XML (V16).
+''' A voucher saved to, loaded from and deleted in the company database, and written to and
+''' read from XML.
 ''' </summary>
 <Collection("Database")>
 Public Class VoucherTests

@@ -4,7 +4,7 @@ Imports BELMEVEL.Valnerex.Licensing
 Imports Xunit
 
 ''' <summary>
-''' O3 the licensing dialogs as Tools > Licensing opens them (same class as RegistrationTests,
+''' The licensing dialogs as Tools > Licensing opens them (same class as RegistrationTests,
 ''' whose licence server stand-in they share): Change Registration offers its fields and, for a
 ''' 16-character serial number, Register, which reaches the server and shows the refusal; the
 ''' licence backup dialog checks the licence and closes.

@@ -1,7 +1,7 @@
 ﻿Imports BELMEVEL
 Imports BELMEVEL.Reports
 
-''' <summary>Report R4, ledger and group interest, over ReportCo (see AccountReportsTests for its vouchers).</summary>
+''' <summary>Ledger and group interest, over ReportCo (see AccountReportsTests for its vouchers).</summary>
 Partial Public Class AccountReportsTests
 
     ''' <summary>

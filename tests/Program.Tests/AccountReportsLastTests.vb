@@ -2,7 +2,7 @@ Imports BELMEVEL
 Imports BELMEVEL.Reports
 
 ''' <summary>
-''' The last of reports R1-R23 over ReportCo (see AccountReportsTests for its vouchers): in November 2026
+''' The last of the account reports over ReportCo (see AccountReportsTests for its vouchers): in November 2026
 ''' 4000 cash went to Mehta, in December rent and furniture took 10000 from the bank and Ravi paid
 ''' 12000 into it (the 25000 cash banked moves between cash and bank, in neither flow).
 ''' </summary>

@@ -2,7 +2,7 @@ Imports BELMEVEL
 Imports BELMEVEL.Reports
 
 ''' <summary>
-''' More of reports R1-R23 over ReportCo (see AccountReportsTests for its vouchers). As at 31-Dec-2026:
+''' More of the account reports over ReportCo (see AccountReportsTests for its vouchers). As at 31-Dec-2026:
 ''' Capital Cr 50000, Cash Dr 21000, State Bank Dr 27000, Ravi Dr 8000, Furniture Dr 7000,
 ''' Mehta Dr 4000 (a creditor paid in advance), Rent Dr 3000, Sales Cr 20000: profit 17000.
 ''' </summary>
@@ -273,7 +273,7 @@ Partial Public Class AccountReportsTests
 End Class
 
 ''' <summary>
-''' The stock reports of R1-R23 over StockCo (see InventoryReportsTests for its items and vouchers). To
+''' The stock summary, physical stock worksheet and inventory extract over StockCo (see InventoryReportsTests for its items and vouchers). To
 ''' 15-Dec-2026: Widget A 20 @ 40 + 10 @ 50 in, 4 out; Gadget B 10 @ 90 + 5 @ 100 in, 2 out.
 ''' </summary>
 Partial Public Class InventoryReportsTests

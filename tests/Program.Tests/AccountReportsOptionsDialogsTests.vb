@@ -2,7 +2,7 @@ Imports BELMEVEL
 Imports BELMEVEL.Reports
 
 ''' <summary>
-''' The options dialogs of reports R1-R23 over ReportCo (see AccountReportsTests for its ledgers and
+''' The options dialogs of the account reports over ReportCo (see AccountReportsTests for its ledgers and
 ''' vouchers): what they list, what they take, and the options they show again.
 ''' </summary>
 Partial Public Class AccountReportsTests

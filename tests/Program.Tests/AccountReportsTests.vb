@@ -4,7 +4,7 @@ Imports BELMEVEL.Reports
 Imports DRADEREL
 
 ''' <summary>
-''' Reports R1-R23 opened as the gallery (Alt+R) opens them, over a company of their own (ReportCo):
+''' The account reports opened as the gallery (Alt+R) opens them, over a company of their own (ReportCo):
 ''' groups, ledgers, and vouchers saved through 007's voucher classes. Totals below are worked by hand.
 ''' </summary>
 <Collection("Company")>

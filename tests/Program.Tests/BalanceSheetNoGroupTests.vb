@@ -1,4 +1,4 @@
-''' <summary>The balance sheet (R8) when a ledger with vouchers has no group (ReportCo, see AccountReportsTests).</summary>
+''' <summary>The balance sheet when a ledger with vouchers has no group (ReportCo, see AccountReportsTests).</summary>
 Partial Public Class AccountReportsTests
 
     <Fact>

@@ -1,7 +1,7 @@
 Imports BELMEVEL
 Imports BELMEVEL.Reports
 
-''' <summary>R2 bank reconciliation over ReportCo (see AccountReportsTests): State Bank in December 2026 has C-1 25000 Dr
+''' <summary>Bank reconciliation over ReportCo (see AccountReportsTests): State Bank in December 2026 has C-1 25000 Dr
 ''' (10-Dec), P-1 10000 Cr and R-1 12000 Dr (15-Dec), 27000 Dr as per the books.</summary>
 Partial Public Class AccountReportsTests
 

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports BELMEVEL
 Imports BELMEVEL.UI
 
-''' <summary>P6 calendar: the home page's Calendar task opens the company's appointments.</summary>
+''' <summary>Calendar: the home page's Calendar task opens the company's appointments.</summary>
 <Collection("Company")>
 Public Class CalendarTests
     Private ReadOnly db As CompanyDatabaseFixture

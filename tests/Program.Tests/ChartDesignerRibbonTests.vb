@@ -5,7 +5,7 @@ Imports DevExpress.XtraBars
 Imports DevExpress.XtraCharts
 
 ''' <summary>
-''' S7: the chart designer's Layout page offers the chart title and legend in its Labels group, and
+''' The chart designer's Layout page offers the chart title and legend in its Labels group, and
 ''' its Design page's Export group saves the chart as an image; the chart has one title.
 ''' </summary>
 <Collection("Company")>

@@ -4,7 +4,7 @@ Imports BELMEVEL
 Imports BELMEVEL.UI
 
 ''' <summary>
-''' O1 data sync: Tools > Data Sync > Server Mode registers the open company with the data-sync
+''' Data sync: Tools > Data Sync > Server Mode registers the open company with the data-sync
 ''' service (stubs/DataSyncService), and Client Mode then finds it open on this machine.
 ''' </summary>
 <Collection("Company")>

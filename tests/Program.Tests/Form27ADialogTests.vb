@@ -1,6 +1,6 @@
 Imports BELMEVEL.Reports
 
-''' <summary>The Form 27A dialogs (R41 TDS/TCS; no report opens them yet): each field shows on its page and can be clicked.</summary>
+''' <summary>The Form 27A dialogs (TDS/TCS; no report opens them yet): each field shows on its page and can be clicked.</summary>
 <Collection("Company")>
 Public Class Form27ADialogTests
     ''' <summary>Shows dlg on its page named page (picked on its tab control, and so on up) and checks that each field of the page (all but the labels) lies inside it and is the control found at its middle.</summary>

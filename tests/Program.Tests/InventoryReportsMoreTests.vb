@@ -3,7 +3,7 @@ Imports BELMEVEL.Reports
 Imports Syncfusion.Windows.Forms.Grid
 
 ''' <summary>
-''' More of reports R24-R46, over InventoryReportsTests' company (StockCo, its figures worked by hand there):
+''' More of the inventory and statutory reports, over InventoryReportsTests' company (StockCo, its figures worked by hand there):
 ''' Widget A closes at 23 (20 + 10 - 4 - 3) at 1300 / 30, Gadget B at 15 (10 + 5 - 2 + 2) at 1600 / 17.
 ''' </summary>
 <Collection("Company")>
@@ -173,7 +173,7 @@ Public Class InventoryReportsMoreTests
                                  End Sub)
     End Sub
 
-    ''' <summary>R42 duty payable (a printed report) shows its page in its preview, with the report's heading drawn, and the preview's own Close ends it.</summary>
+    ''' <summary>Duty payable (a printed report) shows its page in its preview, with the report's heading drawn, and the preview's own Close ends it.</summary>
     <Fact>
     Public Sub DutyPayableShowsItsPageInAPreviewThatClosesFromItself()
         Dim inked As Integer = InkedInPreview("DutyPayableReport", 0, 2)

@@ -3,7 +3,7 @@ Imports BELMEVEL.Reports
 Imports DRADEREL
 
 ''' <summary>
-''' Reports R24-R46 opened as the reports gallery (Alt+R) opens them, over a company of their own
+''' The inventory and statutory reports opened as the reports gallery (Alt+R) opens them, over a company of their own
 ''' (StockCo): stock items with opening balances and vouchers with item lines saved through 007's
 ''' voucher classes. The figures below are worked by hand:
 ''' Widget A: opening 20 @ 40 (800), bought 10 @ 50 (500), sold 4 @ 80; average cost 1300 / 30.
@@ -263,7 +263,7 @@ Public Class InventoryReportsTests
         Assert.Equal(New Date(2027, 4, 1), CDate(db.Query("StockCo_2028", "SELECT StartDate FROM tblAccountingPeriods").Rows(0)(0)))
     End Sub
 
-    ''' <summary>Each report of R24-R43 the gallery lists opens: no exception leaves it (the program would ask to end), only its own notes show.</summary>
+    ''' <summary>Each inventory and statutory report the gallery lists opens: no exception leaves it (the program would ask to end), only its own notes show.</summary>
     <Fact>
     Public Sub NoInventoryOrStatutoryReportThrowsWhileItOpens()
         Dim failed As New List(Of String)

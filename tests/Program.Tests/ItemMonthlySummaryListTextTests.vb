@@ -1,7 +1,7 @@
 Imports BELMEVEL
 Imports BELMEVEL.Reports
 
-''' <summary>R26 stock item monthly summary over StockCo (see InventoryReportsTests): F12's open item list shows the names.</summary>
+''' <summary>Stock item monthly summary over StockCo (see InventoryReportsTests): F12's open item list shows the names.</summary>
 <Collection("Company")>
 Public Class ItemMonthlySummaryListTextTests
     Public Sub New(ByVal fixture As CompanyDatabaseFixture)

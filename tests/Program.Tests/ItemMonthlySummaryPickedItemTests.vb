@@ -1,7 +1,7 @@
 Imports BELMEVEL
 Imports BELMEVEL.Reports
 
-''' <summary>R26 stock item monthly summary over StockCo (see InventoryReportsTests): F12 picks the item, in turn.</summary>
+''' <summary>Stock item monthly summary over StockCo (see InventoryReportsTests): F12 picks the item, in turn.</summary>
 <Collection("Company")>
 Public Class ItemMonthlySummaryPickedItemTests
     Public Sub New(ByVal fixture As CompanyDatabaseFixture)

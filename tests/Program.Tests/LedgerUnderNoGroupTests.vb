@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports BELMEVEL
 
-''' <summary>M1 ledger (013 frmTestLedger): an Under box that names no group, typed or left empty, refuses the save.</summary>
+''' <summary>Ledger (013 frmTestLedger): an Under box that names no group, typed or left empty, refuses the save.</summary>
 <Collection("Company")>
 Public Class LedgerUnderNoGroupTests
     Private ReadOnly db As CompanyDatabaseFixture

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The manufacturing reports (001, R37) over an order and a manufacturing journal made in HomeCo through their windows:
+''' The manufacturing reports (001) over an order and a manufacturing journal made in HomeCo through their windows:
 ''' order MO-21 for 10 Pine Desks (work in progress, dated today); a journal of 10 June 2027 makes 4 Pine Desks from
 ''' 12 Pine Boards at 50, so the desks cost 12 x 50 = 600.
 ''' </summary>

@@ -2,7 +2,7 @@ Imports BELMEVEL
 Imports BELMEVEL.UI
 
 ''' <summary>
-''' The masters gallery's tools on the masters made on their screens (013 M2, M17-M21): XML and
+''' The masters gallery's tools on the masters made on their screens (013): XML and
 ''' Excel export and import into a second company, bulk edit, user-defined fields, auto-create.
 ''' </summary>
 <Collection("Company")>

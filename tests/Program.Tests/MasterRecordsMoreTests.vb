@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports BELMEVEL
 
 ''' <summary>
-''' More of the masters M1-M16 (013) as the masters gallery's factory opens them on HomeCo: the MRP
+''' More of the masters (013) as the masters gallery's factory opens them on HomeCo: the MRP
 ''' list's tasks, re-order levels, budgets, the stock item's lists, labels and the ledger's dialogs.
 ''' </summary>
 <Collection("Company")>

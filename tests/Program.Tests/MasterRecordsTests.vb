@@ -2,7 +2,7 @@ Imports BELMEVEL
 Imports BELMEVEL.UI
 
 ''' <summary>
-''' The masters M1-M16 (013) opened from the masters gallery's factory on the company database HomeCo:
+''' The masters (013) opened from the masters gallery's factory on the company database HomeCo:
 ''' each creates two records, alters one, deletes the other and refuses an empty name.
 ''' </summary>
 <Collection("Company")>

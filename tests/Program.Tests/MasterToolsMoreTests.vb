@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports BELMEVEL
 Imports BELMEVEL.UI
 
-''' <summary>More master screens and tools (013 M14, M15, M17) on the company database HomeCo.</summary>
+''' <summary>More master screens and tools (013) on the company database HomeCo.</summary>
 <Collection("Company")>
 Public Class MasterToolsMoreTests
     Private ReadOnly db As CompanyDatabaseFixture

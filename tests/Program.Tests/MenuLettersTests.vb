@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports BELMEVEL
 
-''' <summary>Issue 41 item 1: a letter typed without Alt that no control takes opens no menu of the main window.</summary>
+''' <summary>A letter typed without Alt that no control takes opens no menu of the main window.</summary>
 <Collection("Company")>
 Public Class MenuLettersTests
 

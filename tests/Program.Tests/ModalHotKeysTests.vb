@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports BELMEVEL.UI
 
-''' <summary>Issue 31 item 2: once a modal box over the main window is closed, the keys reach the main window again (Alt+W closes the report).</summary>
+''' <summary>Once a modal box over the main window is closed, the keys reach the main window again (Alt+W closes the report).</summary>
 <Collection("Company")>
 Public Class ModalHotKeysTests
 

@@ -3,7 +3,7 @@ Imports BELMEVEL
 Imports BELMEVEL.Reports
 Imports BELMEVEL.UI
 
-''' <summary>Orders and notes entered in the voucher window (012 frmVoucher) with their stock items, as the order and pending-bill reports (R24, R32, R33) show them.</summary>
+''' <summary>Orders and notes entered in the voucher window (012 frmVoucher) with their stock items, as the order and pending-bill reports show them.</summary>
 <Collection("Company")>
 Public Class OrderEntryTests
     Private ReadOnly db As CompanyDatabaseFixture

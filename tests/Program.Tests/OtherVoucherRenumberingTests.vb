@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 32 item 2: a stock journal or physical stock entered with an earlier date than ones of its
+''' A stock journal or physical stock entered with an earlier date than ones of its
 ''' type already saved (from the vouchers gallery, Alt+T) moves their numbers on, so each voucher of
 ''' the type keeps a number of its own in date order.
 ''' </summary>

@@ -26,7 +26,7 @@ Public Class AgentCommissionReport
     End Sub
 End Class
 
-''' <summary>P9 report plug-ins: Tools > Plug-ins lists the plug-ins found beside the program and opens the one chosen.</summary>
+''' <summary>Report plug-ins: Tools > Plug-ins lists the plug-ins found beside the program and opens the one chosen.</summary>
 Public Class PluginTests
     <Fact>
     Public Sub ToolsPlugInsListsThePlugInReportsAndOpensTheChosenOne()

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports BELMEVEL
 Imports BELMEVEL.UI
 
-''' <summary>Issue 31 item 2: once a reminder box is closed, the main window has the keyboard (its hot keys) again.</summary>
+''' <summary>Once a reminder box is closed, the main window has the keyboard (its hot keys) again.</summary>
 <Collection("Company")>
 Public Class ReminderHotKeysTests
     Private ReadOnly db As CompanyDatabaseFixture

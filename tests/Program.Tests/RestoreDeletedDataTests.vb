@@ -3,7 +3,7 @@ Imports BELMEVEL.UI
 
 ''' <summary>
 ''' Tools > Restore Deleted Data (011 frmRestoreData) brings back a ledger deleted on the ledger
-''' screen and a voucher deleted from the voucher window (S4), on the company database HomeCo.
+''' screen and a voucher deleted from the voucher window, on the company database HomeCo.
 ''' </summary>
 <Collection("Company")>
 Public Class RestoreDeletedDataTests

@@ -6,7 +6,7 @@ Imports DRADEREL
 ''' <summary>
 ''' Serial numbers: an item kept by serial number (013's item screen) entered on a voucher's item line opens the serial
 ''' number window (012 frmSerialNo); the numbers are saved under the line's batch (BatchSerialNumbers) and the
-''' serial number details report (R36) lists them.
+''' serial number details report lists them.
 ''' </summary>
 <Collection("Company")>
 Public Class SerialNumberTests

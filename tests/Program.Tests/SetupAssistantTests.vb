@@ -3,7 +3,7 @@ Imports System.Data
 Imports BELMEVEL
 Imports BELMEVEL.UI
 
-''' <summary>P2 new company: the setup assistant from its first page to Finish, as the start
+''' <summary>New company: the setup assistant from its first page to Finish, as the start
 ''' screen's New Company opens it.</summary>
 <Collection("Company")>
 Public Class NewCompanyTests

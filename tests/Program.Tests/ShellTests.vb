@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports BELMEVEL
 Imports BELMEVEL.UI
 
-''' <summary>P1 the start screen's links and the main window's exit, as the program's start joins them.</summary>
+''' <summary>The start screen's links and the main window's exit, as the program's start joins them.</summary>
 <Collection("Company")>
 Public Class ShellTests
     Private ReadOnly db As CompanyDatabaseFixture
@@ -56,7 +56,7 @@ Public Class ShellTests
 
     <Fact>
     Public Sub FileOpenWithSeveralWindowsOpenAsksEachQuestionOnceAndGoesToTheStartScreen()
-        ' Each question comes once, then the company is closed and the start screen follows (issue 31 item 1).
+        ' Each question comes once, then the company is closed and the start screen follows.
         Dim companies As New BELMEVEL.CompanyCollection
         companies.OpenCompany("HomeCo", True)
         Singleton.BELMEVELInstance = New TPlusPlusInstance(companies)

@@ -3,7 +3,7 @@ Imports BELMEVEL.UI
 Imports BELMEVEL.SmartCharts
 Imports DevExpress.XtraCharts
 
-''' <summary>S7: the chart designer (008) opened from the main window's View menu.</summary>
+''' <summary>The chart designer (008) opened from the main window's View menu.</summary>
 <Collection("Company")>
 Public Class SmartChartsMenuTests
     Private ReadOnly db As CompanyDatabaseFixture

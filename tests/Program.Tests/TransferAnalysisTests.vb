@@ -4,7 +4,7 @@ Imports DRADEREL
 Imports Syncfusion.Windows.Forms.Grid
 
 ''' <summary>
-''' Transfer and ledger analysis (R35) opened as the reports gallery opens them, over a company of their own (TransferCo),
+''' Transfer and ledger analysis opened as the reports gallery opens them, over a company of their own (TransferCo),
 ''' its vouchers saved through 007's voucher classes. Worked by hand:
 ''' purchase P-T1 (Mill Supplier, Cotton Purchases): Raw Cotton 200 @ 20 = 4000;
 ''' stock journal SJ-1: Raw Cotton 100 @ 20 = 2000 consumed, Yarn 80 @ 25 = 2000 produced;

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 32 item 2: a payment entered with an earlier date than payments already saved (here from
+''' A payment entered with an earlier date than payments already saved (here from
 ''' Additional Cost of Purchase, Alt+T) moves their numbers on, so each payment keeps a number of its own.
 ''' </summary>
 <Collection("Company")>

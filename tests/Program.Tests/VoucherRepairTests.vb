@@ -1,7 +1,7 @@
 Imports System.Data
 Imports BELMEVEL
 
-''' <summary>Tools > Repair Active Company: 007's look-ups of incomplete entries and of payments entered twice (V17).</summary>
+''' <summary>Tools > Repair Active Company: 007's look-ups of incomplete entries and of payments entered twice.</summary>
 <Collection("Company")>
 Public Class VoucherRepairTests
     Private ReadOnly db As CompanyDatabaseFixture

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports System.Windows.Forms
 
 ''' <summary>
-''' P12 tax settings: the assistant's pages fill the service tax (from the excise registration),
+''' Tax settings: the assistant's pages fill the service tax (from the excise registration),
 ''' FBT and TCS details of a new company, the company loads them back, and the assistant opened
 ''' over the company (Tools > Server > Company Settings) shows them and stores what was altered.
 ''' </summary>

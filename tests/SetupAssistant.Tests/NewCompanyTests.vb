@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports System.Windows.Forms
 
 ''' <summary>
-''' P2 new company: the setup assistant's pages keep what was entered, closing it after Finish
+''' New company: the setup assistant's pages keep what was entered, closing it after Finish
 ''' creates the company database on the database stand-in from Database/Company.sql and makes it
 ''' the company opened next, and the program's own login (CompanyCollection.OpenCompany) opens it.
 ''' The assistant and its pages are Friend to the program, so they are reached by reflection.

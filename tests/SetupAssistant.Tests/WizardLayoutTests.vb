@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports System.Windows.Forms
 
 ''' <summary>
-''' P2 layout: the company-details page puts each label in the row of the field it names, and the
+''' Layout: the company-details page puts each label in the row of the field it names, and the
 ''' assistant shows no stray page-title label and a plain Next caption.
 ''' </summary>
 Public Class WizardLayoutTests

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports BELMEVEL.SmartList
 
 ''' <summary>
-''' S3 barcode labels: the item grid's IsSelected column is a tick box (the query's CAST(NULL AS BIT)),
+''' Barcode labels: the item grid's IsSelected column is a tick box (the query's CAST(NULL AS BIT)),
 ''' so the user ticks one row, then the next, and OK makes the labels of the ticked items.
 ''' </summary>
 <Collection("Database")>

@@ -4,8 +4,8 @@ Imports BELMEVEL.SmartList.ContactsDataSetTableAdapters
 Imports DevExpress.XtraPivotGrid
 
 ''' <summary>
-''' The jobs that read the company database, through the database stand-in: pivot reports (S2),
-''' the restore window's data (S4), contacts (S5).
+''' The jobs that read the company database, through the database stand-in: pivot reports,
+''' the restore window's data, contacts.
 ''' </summary>
 <Collection("Database")>
 Public Class DatabaseTests

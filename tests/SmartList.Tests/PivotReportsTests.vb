@@ -4,7 +4,7 @@ Imports BELMEVEL.Reports
 Imports BELMEVEL.SmartList
 
 ''' <summary>
-''' S2: every pivot of the smart-list window's Reports menu opens, and those of the kinds of
+''' Every pivot of the smart-list window's Reports menu opens, and those of the kinds of
 ''' vouchers entered (a sale with stock lines, a sales order, a purchase order) show their figures.
 ''' </summary>
 <Collection("Database")>

@@ -1,7 +1,7 @@
 Imports BELMEVEL.SmartList
 
 ''' <summary>
-''' S2: Sales by Category and Sales by Product And User show each sold item's stock group (the
+''' Sales by Category and Sales by Product And User show each sold item's stock group (the
 ''' stock item's Under: Parentgroupid, Primary when none).
 ''' </summary>
 <Collection("Database")>

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports BELMEVEL.SmartList
 
 ''' <summary>
-''' S4 Restore Deleted Data: Restore with nothing ticked restores nothing; a ticked row is restored
+''' Restore Deleted Data: Restore with nothing ticked restores nothing; a ticked row is restored
 ''' and then no longer listed.
 ''' </summary>
 <Collection("Database")>

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports BELMEVEL.SmartList
 
 ''' <summary>
-''' S4 Restore Deleted Data: a deleted voucher is listed with its Export box unticked, and ticked
+''' Restore Deleted Data: a deleted voucher is listed with its Export box unticked, and ticked
 ''' once, Restore puts it back and it leaves the list.
 ''' </summary>
 <Collection("Database")>

@@ -2,7 +2,7 @@ Imports BELMEVEL.SmartList
 
 ''' <summary>
 ''' The smart lists' columns kept under the names the lists read, the lists' deletes, and the
-''' masters and vouchers deleted from their own screens brought back by Restore Deleted Data (S4),
+''' masters and vouchers deleted from their own screens brought back by Restore Deleted Data,
 ''' on a company database made from Company.sql.
 ''' </summary>
 <Collection("Database")>

@@ -5,7 +5,7 @@ Imports BELMEVEL.Reports
 Imports BELMEVEL.SmartList
 
 ''' <summary>
-''' S1: the Vouchers list shows the stock lines of a sale with the ledger's group, "Today's Sales
+''' The Vouchers list shows the stock lines of a sale with the ledger's group, "Today's Sales
 ''' Transactions" lists the sale, a grouped list keeps room for its rows under each group's band
 ''' when it is filtered, and Export writes each format as its own kind of file.
 ''' </summary>

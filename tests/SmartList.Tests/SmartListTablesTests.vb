@@ -1,7 +1,7 @@
 Imports BELMEVEL.SmartList
 
 ''' <summary>
-''' S1: each smart list returns the rows of a company database made from Company.sql, from the
+''' Each smart list returns the rows of a company database made from Company.sql, from the
 ''' tables the masters and vouchers keep them in.
 ''' </summary>
 <Collection("Database")>

@@ -2,7 +2,7 @@ Imports BELMEVEL.Reports
 Imports BELMEVEL.SmartList
 
 ''' <summary>
-''' S1: the smart-list viewer's views are the list add-ins, by title; a saved list is the one
+''' The smart-list viewer's views are the list add-ins, by title; a saved list is the one
 ''' loaded again.
 ''' </summary>
 Public Class SmartListViewsTests

@@ -5,8 +5,8 @@ Imports BELMEVEL.SmartList
 
 ''' <summary>
 ''' The smart-list window as the View menu opens it, on a company database made from Company.sql:
-''' the ledger list (S1) with a row deleted and restored from Restore Deleted Data (S4), and a
-''' pivot report of its Reports menu (S2).
+''' the ledger list with a row deleted and restored from Restore Deleted Data, and a
+''' pivot report of its Reports menu.
 ''' </summary>
 <Collection("Database")>
 Public Class SmartListWindowTests

@@ -6,7 +6,7 @@ Imports DevExpress.XtraGrid.Views.Grid
 
 ''' <summary>
 ''' The smart-list windows open (designers, stand-ins and placeholder resources), and a grid
-''' layout is saved as a named template (S6).
+''' layout is saved as a named template.
 ''' </summary>
 Public Class WindowsTests
     <Theory>
