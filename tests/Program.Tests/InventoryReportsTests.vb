@@ -302,7 +302,7 @@ Public Class InventoryReportsTests
                      Dim report As BaseReports = CType(Open("DayBook"), BaseReports)
                      report.SetParam(New ParamDayBook With {.FromDate = New Date(2026, 12, 1), .ToDate = New Date(2026, 12, 31), .LedgerCriteriaID = Ids("Customer Alpha")})
                      report.UpdateReport()
-                     Dim menu As ContextMenu = CType(report.GetGrids()(0).ContextMenu, ContextMenu)
+                     Dim menu As ContextMenu = report.GetGrids()(0).ContextMenu
                      Dim timer As New Timer With {.Interval = 100}
                      AddHandler timer.Tick, AddressOf AnswerStockCo2027
                      timer.Start()
