@@ -1,8 +1,8 @@
-''' <summary>The balance sheet (R8) when a ledger with vouchers has no group (ReportCo, see ReportsR1Tests).</summary>
-Partial Public Class ReportsR1Tests
+''' <summary>The balance sheet when a ledger with vouchers has no group (ReportCo, see AccountReportsTests).</summary>
+Partial Public Class AccountReportsTests
 
     <Fact>
-    Public Sub R8BalanceSheetLeavesOutALedgerWithNoGroup()
+    Public Sub BalanceSheetLeavesOutALedgerWithNoGroup()
         db.Execute("ReportCo", "UPDATE LEDGER SET ParentID = NULL WHERE Name = 'Furniture'")
         Try
             WithMain(Sub(main)

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The manufacturing reports (001, R37) over an order and a manufacturing journal made in HomeCo through their windows:
+''' The manufacturing reports (001) over an order and a manufacturing journal made in HomeCo through their windows:
 ''' order MO-21 for 10 Pine Desks (work in progress, dated today); a journal of 10 June 2027 makes 4 Pine Desks from
 ''' 12 Pine Boards at 50, so the desks cost 12 x 50 = 600.
 ''' </summary>
@@ -39,7 +39,7 @@ Public Class ManufacturingReportsTests
                                       End Using
                                       messages.AddRange(VoucherJobsTests.Answering(Sub(box) box.Close(),
                                                                                    Sub()
-                                                                                       Using report As Form = ReportsR24Tests.Open("MfgOrderComparision")
+                                                                                       Using report As Form = InventoryReportsTests.Open("MfgOrderComparision")
                                                                                            Application.DoEvents()
                                                                                            Dim tv As DevExpress.XtraTreeList.TreeList = CType(Field(report, "tv"), DevExpress.XtraTreeList.TreeList)
                                                                                            Assert.Equal({"OrderNumber", "VouchersDate", "StockItemName", "Quantity", "ProducedQuantity", "ProducedAmount"}, tv.Columns.Cast(Of DevExpress.XtraTreeList.Columns.TreeListColumn)().Select(Function(c) c.Caption).ToArray())

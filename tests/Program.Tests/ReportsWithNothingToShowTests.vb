@@ -18,33 +18,33 @@ Public Class ReportsWithNothingToShowTests
     End Sub
 
     <Fact>
-    Public Sub R7CostCentreBreakupF12OpensItsOptionsAndKeepsThem()
+    Public Sub CostCentreBreakupF12OpensItsOptionsAndKeepsThem()
         FromGallery("CostCentreBreakup", Sub(main, report)
-                                             ReportsR24Tests.Customize(main, Sub(dlg) CType(Field(dlg, "chkDetailed"), CheckBox).Checked = True)
-                                             ReportsR24Tests.Customize(main, Sub(dlg) Assert.True(CType(Field(dlg, "chkDetailed"), CheckBox).Checked))
+                                             InventoryReportsTests.Customize(main, Sub(dlg) CType(Field(dlg, "chkDetailed"), CheckBox).Checked = True)
+                                             InventoryReportsTests.Customize(main, Sub(dlg) Assert.True(CType(Field(dlg, "chkDetailed"), CheckBox).Checked))
                                          End Sub)
     End Sub
 
     <Fact>
-    Public Sub R4LedgerInterestOpensWithNoLedgerWhenNoneHasInterestOn()
+    Public Sub LedgerInterestOpensWithNoLedgerWhenNoneHasInterestOn()
         FromGallery("LedgerInterest", Sub(main, report) Assert.Equal("Interest: ", report.Text))
     End Sub
 
     <Fact>
-    Public Sub R53SerialNumberHistoryF12OpensItsOptionsWithNoSerialNumberInTheBooksAndKeepsItsTicks()
+    Public Sub SerialNumberHistoryF12OpensItsOptionsWithNoSerialNumberInTheBooksAndKeepsItsTicks()
         Dim tick As Func(Of Form, String, CheckBox) = Function(dlg, name) CType(Field(dlg, name), CheckBox)
         FromGallery("SerialNumberHistory", Sub(main, report)
-                                               ReportsR24Tests.Customize(main, Sub(dlg)
+                                               InventoryReportsTests.Customize(main, Sub(dlg)
                                                                                    Assert.Equal(-1, CType(Field(dlg, "cboSerialNo"), ComboBox).SelectedIndex)
                                                                                    tick(dlg, "CheckBox1").Checked = True
                                                                                    tick(dlg, "CheckBox2").Checked = True
                                                                                End Sub)
-                                               ReportsR24Tests.Customize(main, Sub(dlg) Assert.Equal({True, True}, {tick(dlg, "CheckBox1").Checked, tick(dlg, "CheckBox2").Checked}))
+                                               InventoryReportsTests.Customize(main, Sub(dlg) Assert.Equal({True, True}, {tick(dlg, "CheckBox1").Checked, tick(dlg, "CheckBox2").Checked}))
                                            End Sub)
     End Sub
 
     <Fact>
-    Public Sub R41CertificatesBoxesShowBesideTheGridTakeADateAndAltWClosesIt()
+    Public Sub CertificatesBoxesShowBesideTheGridTakeADateAndAltWClosesIt()
         FromGallery("Certificates", Sub(main, report)
                                         Dim grid As Control = CType(Field(report, "Grd"), Control)
                                         Dim issueDate As TextBox = CType(Field(report, "txtCertificateIssueDate"), TextBox)

@@ -3,7 +3,7 @@ Imports BELMEVEL.Reports
 Imports DRADEREL
 
 ''' <summary>
-''' Reports R24-R46 opened as the reports gallery (Alt+R) opens them, over a company of their own
+''' The inventory and statutory reports opened as the reports gallery (Alt+R) opens them, over a company of their own
 ''' (StockCo): stock items with opening balances and vouchers with item lines saved through 007's
 ''' voucher classes. The figures below are worked by hand:
 ''' Widget A: opening 20 @ 40 (800), bought 10 @ 50 (500), sold 4 @ 80; average cost 1300 / 30.
@@ -12,7 +12,7 @@ Imports DRADEREL
 ''' January 2027, not billed: delivery note 3 Widget A @ 80, receipt note 2 Gadget B @ 100.
 ''' </summary>
 <Collection("Company")>
-Public Class ReportsR24Tests
+Public Class InventoryReportsTests
     Friend Shared ReadOnly Setup As New Lazy(Of Boolean)(AddressOf CreateCompany)
     Friend Shared db As CompanyDatabaseFixture
     Friend Shared ReadOnly Ids As New Dictionary(Of String, Integer)
@@ -117,7 +117,7 @@ Public Class ReportsR24Tests
     End Function
 
     <Fact>
-    Public Sub R29StockVouchersRunTheItemsClosingAndF12PicksTheItem()
+    Public Sub StockVouchersRunTheItemsClosingAndF12PicksTheItem()
         WithMain(Sub(main)
                      Dim report As Form = Open("StockVouchers")
                      Dim grd As Syncfusion.Windows.Forms.Grid.GridControl = CType(Field(report, "Grd"), Syncfusion.Windows.Forms.Grid.GridControl)
@@ -133,7 +133,7 @@ Public Class ReportsR24Tests
     End Sub
 
     <Fact>
-    Public Sub R31ReOrderStatusNetsClosingStockWithPendingOrders()
+    Public Sub ReOrderStatusNetsClosingStockWithPendingOrders()
         WithMain(Sub(main)
                      Dim report As Form = Open("ReOrderStatus")
                      Assert.Equal("Re-Order Status", report.Text)
@@ -146,7 +146,7 @@ Public Class ReportsR24Tests
     End Sub
 
     <Fact>
-    Public Sub R33PendingBillsListTheNotesNotYetBilled()
+    Public Sub PendingBillsListTheNotesNotYetBilled()
         WithMain(Sub(main)
                      Dim report As Form = Open("SalesPurchaseBillsPending")
                      Dim grd As Syncfusion.Windows.Forms.Grid.GridControl = CType(Field(report, "grd"), Syncfusion.Windows.Forms.Grid.GridControl)
@@ -157,7 +157,7 @@ Public Class ReportsR24Tests
     End Sub
 
     <Fact>
-    Public Sub R34MaterialConsumptionValuesWhatWentOutAtAverageCost()
+    Public Sub MaterialConsumptionValuesWhatWentOutAtAverageCost()
         WithMain(Sub(main)
                      Dim report As Form = Open("MaterialConsumptionSummary")
                      Dim grd As Syncfusion.Windows.Forms.Grid.GridControl = CType(Field(report, "grd"), Syncfusion.Windows.Forms.Grid.GridControl)
@@ -185,7 +185,7 @@ Public Class ReportsR24Tests
     End Sub
 
     <Fact>
-    Public Sub R44AReportIsFilteredEmailedAndPrintedToPreview()
+    Public Sub AReportIsFilteredEmailedAndPrintedToPreview()
         WithMain(Sub(main)
                      Dim report As BaseReports = CType(Open("StockVouchers"), BaseReports)
                      Answer(Of DlgFilter)(AddressOf report.Filter, Sub(dlg)
@@ -242,7 +242,7 @@ Public Class ReportsR24Tests
     End Sub
 
     <Fact>
-    Public Sub R45YearEndCarriesClosingBalancesIntoTheNextPeriod()
+    Public Sub YearEndCarriesClosingBalancesIntoTheNextPeriod()
         db.CreateCompanyDatabase("StockCo2027")
         WithMain(Sub(main)
                      Dim timer As New Timer With {.Interval = 100}
@@ -263,7 +263,7 @@ Public Class ReportsR24Tests
         Assert.Equal(New Date(2027, 4, 1), CDate(db.Query("StockCo_2028", "SELECT StartDate FROM tblAccountingPeriods").Rows(0)(0)))
     End Sub
 
-    ''' <summary>Each report of R24-R43 the gallery lists opens: no exception leaves it (the program would ask to end), only its own notes show.</summary>
+    ''' <summary>Each inventory and statutory report the gallery lists opens: no exception leaves it (the program would ask to end), only its own notes show.</summary>
     <Fact>
     Public Sub NoInventoryOrStatutoryReportThrowsWhileItOpens()
         Dim failed As New List(Of String)
@@ -297,12 +297,12 @@ Public Class ReportsR24Tests
     End Sub
 
     <Fact>
-    Public Sub R46TheDayBooksLedgerGetsAConfirmationLetter()
+    Public Sub TheDayBooksLedgerGetsAConfirmationLetter()
         WithMain(Sub(main)
                      Dim report As BaseReports = CType(Open("DayBook"), BaseReports)
                      report.SetParam(New ParamDayBook With {.FromDate = New Date(2026, 12, 1), .ToDate = New Date(2026, 12, 31), .LedgerCriteriaID = Ids("Customer Alpha")})
                      report.UpdateReport()
-                     Dim menu As ContextMenu = CType(report.GetGrids()(0).ContextMenu, ContextMenu)
+                     Dim menu As ContextMenu = report.GetGrids()(0).ContextMenu
                      Dim timer As New Timer With {.Interval = 100}
                      AddHandler timer.Tick, AddressOf AnswerStockCo2027
                      timer.Start()

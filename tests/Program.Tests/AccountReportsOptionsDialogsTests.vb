@@ -2,13 +2,13 @@ Imports BELMEVEL
 Imports BELMEVEL.Reports
 
 ''' <summary>
-''' The options dialogs of reports R1-R23 over ReportCo (see ReportsR1Tests for its ledgers and
+''' The options dialogs of the account reports over ReportCo (see AccountReportsTests for its ledgers and
 ''' vouchers): what they list, what they take, and the options they show again.
 ''' </summary>
-Partial Public Class ReportsR1Tests
+Partial Public Class AccountReportsTests
 
     <Fact>
-    Public Sub R8BalanceSheetF12ShowsTheValuationTypeChosenLastTime()
+    Public Sub BalanceSheetF12ShowsTheValuationTypeChosenLastTime()
         Dim shown As String = Nothing
         Dim listed As Integer
         WithMain(Sub(main)
@@ -25,7 +25,7 @@ Partial Public Class ReportsR1Tests
     End Sub
 
     <Fact>
-    Public Sub R7CostCentreMonthlySummaryOptionsShowTheOptionsTheyAreGiven()
+    Public Sub CostCentreMonthlySummaryOptionsShowTheOptionsTheyAreGiven()
         WithMain(Sub(main)
                      Using dlg As New DlgCRCCMontlySummary(New ParamCCMonthly With {.CostCentre = ""}, "")
                          dlg.UpdateControls(New ParamCCMonthly With {.CostCentre = "", .ShowAverage = True, .ShowPercentage = True})
@@ -36,7 +36,7 @@ Partial Public Class ReportsR1Tests
     End Sub
 
     <Fact>
-    Public Sub R5LedgerPaymentPerformanceOptionsListTheDebtorsAndCreditorsLedgers()
+    Public Sub LedgerPaymentPerformanceOptionsListTheDebtorsAndCreditorsLedgers()
         WithMain(Sub(main)
                      Using dlg As New DlgCRLedgerPaymentPerformance(New ParamLedgerPaymentPerformance With {.LedgerName = "Ravi Traders"}, "")
                          dlg.Show(main)

@@ -4,11 +4,11 @@ Imports BELMEVEL.Reports
 Imports DRADEREL
 
 ''' <summary>
-''' Reports R1-R23 opened as the gallery (Alt+R) opens them, over a company of their own (ReportCo):
+''' The account reports opened as the gallery (Alt+R) opens them, over a company of their own (ReportCo):
 ''' groups, ledgers, and vouchers saved through 007's voucher classes. Totals below are worked by hand.
 ''' </summary>
 <Collection("Company")>
-Public Class ReportsR1Tests
+Public Class AccountReportsTests
     Private Shared ReadOnly Setup As New Lazy(Of Boolean)(AddressOf CreateCompany)
     Private Shared db As CompanyDatabaseFixture
     Private Shared ReadOnly Ledger As New Dictionary(Of String, Integer)
@@ -68,12 +68,12 @@ Public Class ReportsR1Tests
 
     ''' <summary>Presses F12 on the main window and answers the options dialog that opens with answer.</summary>
     Private Shared Sub Customize(ByVal main As Form, ByVal answer As Action(Of BaseDlgReportCustomize))
-        ReportsR24Tests.Customize(main, Sub(dlg) answer(CType(dlg, BaseDlgReportCustomize)))
+        InventoryReportsTests.Customize(main, Sub(dlg) answer(CType(dlg, BaseDlgReportCustomize)))
     End Sub
 
     ''' <summary>Sets the options dialog's period (its date tab).</summary>
     Private Shared Sub Period(ByVal dlg As BaseDlgReportCustomize, ByVal from As Date, ByVal upTo As Date)
-        ReportsR24Tests.Period(dlg, from, upTo)
+        InventoryReportsTests.Period(dlg, from, upTo)
     End Sub
 
     ''' <summary>The report's grid of that name.</summary>
@@ -87,7 +87,7 @@ Public Class ReportsR1Tests
     End Function
 
     <Fact>
-    Public Sub R1DayBookF12ChangesItsPeriod()
+    Public Sub DayBookF12ChangesItsPeriod()
         WithMain(Sub(main)
                      Dim report As frmDayBook = CType(Open("DayBook"), frmDayBook)
                      report.SetParam(New ParamDayBook With {.FromDate = New Date(2026, 12, 15), .ToDate = New Date(2026, 12, 15)})
@@ -100,7 +100,7 @@ Public Class ReportsR1Tests
     End Sub
 
     <Fact>
-    Public Sub R2BankReconciliationListsTheBankLedgersLinesOfThePeriod()
+    Public Sub BankReconciliationListsTheBankLedgersLinesOfThePeriod()
         WithMain(Sub(main)
                      Dim report As IReportForm = CType(Open("BankReconcilation"), IReportForm)
                      report.SetParam(New ParamDayBook With {.FromDate = New Date(2026, 12, 1), .ToDate = New Date(2026, 12, 31)})
@@ -121,7 +121,7 @@ Public Class ReportsR1Tests
     End Sub
 
     <Fact>
-    Public Sub R14ColumnarRegisterHasAColumnPerLedgerWithItsTotal()
+    Public Sub ColumnarRegisterHasAColumnPerLedgerWithItsTotal()
         WithMain(Sub(main)
                      Dim report As Form = Open("ColumnarRegister")
                      Customize(main, Sub(dlg) Period(dlg, New Date(2026, 12, 1), New Date(2026, 12, 31)))
@@ -144,7 +144,7 @@ Public Class ReportsR1Tests
     End Sub
 
     <Fact>
-    Public Sub R6LedgerMonthlySummaryF12ChangesItsLedgerAndPeriod()
+    Public Sub LedgerMonthlySummaryF12ChangesItsLedgerAndPeriod()
         WithMain(Sub(main)
                      Dim report As Form = Open("LedgerMonthlySummary")
                      Customize(main, Sub(dlg)
@@ -159,7 +159,7 @@ Public Class ReportsR1Tests
     End Sub
 
     <Fact>
-    Public Sub R9ProfitAndLossListsIncomeAndExpenseGroupsAndTheNettProfit()
+    Public Sub ProfitAndLossListsIncomeAndExpenseGroupsAndTheNettProfit()
         WithMain(Sub(main)
                      Dim report As Form = Open("PL")
                      Customize(main, Sub(dlg) Period(dlg, New Date(2026, 12, 1), New Date(2026, 12, 31)))
@@ -169,7 +169,7 @@ Public Class ReportsR1Tests
     End Sub
 
     <Fact>
-    Public Sub R12TrialBalanceF12ChangesTheDateItIsDrawnUpTo()
+    Public Sub TrialBalanceF12ChangesTheDateItIsDrawnUpTo()
         ' The ledgers' opening balances as the ledger screen keeps them: Cash 1000 Dr, Capital 1000 Cr (BalanceType 1).
         db.Execute("ReportCo", "UPDATE LEDGER SET OpeningBalance = 1000, BalanceType = CASE WHEN Name = 'Capital' THEN 1 ELSE 0 END WHERE Name IN ('Cash', 'Capital')")
         Try

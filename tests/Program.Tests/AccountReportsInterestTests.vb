@@ -1,8 +1,8 @@
 ﻿Imports BELMEVEL
 Imports BELMEVEL.Reports
 
-''' <summary>Report R4, ledger and group interest, over ReportCo (see ReportsR1Tests for its vouchers).</summary>
-Partial Public Class ReportsR1Tests
+''' <summary>Ledger and group interest, over ReportCo (see AccountReportsTests for its vouchers).</summary>
+Partial Public Class AccountReportsTests
 
     ''' <summary>
     ''' Ravi Traders at 18 % on 365-day years, with an opening balance of 2000 Dr: 2000 Dr from 1-Dec-2026,
@@ -11,7 +11,7 @@ Partial Public Class ReportsR1Tests
     ''' all of December's 40: 74.67.
     ''' </summary>
     <Fact>
-    Public Sub R4LedgerInterestWorksTheInterestOnTheBalanceRangeByRange()
+    Public Sub LedgerInterestWorksTheInterestOnTheBalanceRangeByRange()
         db.Execute("ReportCo", "UPDATE LEDGER SET IsInterestOn = 1 WHERE Name IN ('Ravi Traders', 'Mehta Supplies')")
         db.Execute("ReportCo", "INSERT INTO LedgerInterestDetail (BillID, InterestRate, Style) SELECT ID, CASE WHEN Name = 'Ravi Traders' THEN 18 ELSE 12 END, CASE WHEN Name = 'Ravi Traders' THEN 1 ELSE 2 END " &
                    "FROM LEDGER WHERE IsInterestOn = 1 AND NOT EXISTS (SELECT 1 FROM LedgerInterestDetail d WHERE d.BillID = LEDGER.ID)")
