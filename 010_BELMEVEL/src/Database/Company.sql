@@ -941,7 +941,7 @@ CREATE TABLE BatchAllocations (BatchAllocationsID int IDENTITY(1,1) NOT NULL PRI
 GO
 
 -- ===================================================================================
--- 013 masters (set E): excise types of duty, types of item, cost-centre classes (name in
+-- 013 masters: excise types of duty, types of item, cost-centre classes (name in
 -- column 0), group aliases, stock items' default ledgers, bill-wise interest rules, currency
 -- formats and rate lists, and the remote masters list data sync renames.
 -- ===================================================================================
@@ -1046,7 +1046,7 @@ GO
 ALTER TABLE tblStockItem ADD Remarks nvarchar(255) NULL
 GO
 
--- M16 letters of credit (013 LCMaster, frmLCMaster, frmLCMaterialReceivingDetails): the LC's own columns, named after the entity's properties it saves.
+-- Letters of credit (013 LCMaster, frmLCMaster, frmLCMaterialReceivingDetails): the LC's own columns, named after the entity's properties it saves.
 ALTER TABLE tblLCMaster ADD LCName nvarchar(255) NULL
 GO
 ALTER TABLE tblLCMaster ADD MaintainIndentInformation bit NOT NULL DEFAULT 0
@@ -1088,7 +1088,7 @@ GO
 ALTER TABLE tblLCMaster ADD CurrencyName nvarchar(100) NULL
 GO
 
--- Set s6mfg (013 M14/M15/M17-M21): warranty periods (013 Warranty, frmMachineDefinition's warranty list).
+-- 013 manufacturing masters: warranty periods (013 Warranty, frmMachineDefinition's warranty list).
 CREATE TABLE tblWarranty (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, Description nvarchar(255) NULL, Period int NULL, PeriodType int NULL)
 GO
 -- Masters the XML export of all masters reads (013 MasterXML through eHierarchy) that no screen keeps elsewhere yet.
@@ -1172,7 +1172,7 @@ CREATE TABLE MACHINE_DEFINITION (
     MAINTENANCE_VARIABLE_OH_PERCENTAGE bit NULL
 GO
 
--- 013 set s6attr (M5 item attribute templates, frmStockItemAttributes): a template's name, description and remarks.
+-- 013 item attribute templates (frmStockItemAttributes): a template's name, description and remarks.
 CREATE TABLE ItemAttribute (
     ItemAttributeID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     Name nvarchar(255) NULL,
@@ -1182,7 +1182,7 @@ CREATE TABLE ItemAttribute (
 GO
 
 -- ===================================================================================
--- 013 small masters (set M12/M13): brands' and manufacturers' descriptions (013 Brand,
+-- 013 small masters: brands' and manufacturers' descriptions (013 Brand,
 -- Manufacturer: frmBrand, frmManufacturer save name, description and alias); tenders (013
 -- Tender, frmTender: name, ledger, currency, kind, order, in use, validation mask).
 -- ===================================================================================
@@ -1195,7 +1195,7 @@ GO
 CREATE TABLE tblTender (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, LedgerID int NULL, CurrencyID int NULL, AdditionalDetailType int NULL, DisplayOrder int NULL, IsInActive bit NULL, ValidationMask nvarchar(255) NULL, RemoteID nvarchar(50) NULL)
 GO
 
--- s6acct (013 M6-M10): a voucher type's prefixes, suffixes and restart numbering (013 clsMasters.SaveVoucherType;
+-- 013 voucher types: a voucher type's prefixes, suffixes and restart numbering (013 clsMasters.SaveVoucherType;
 -- columns as VoucherPrefixView, VoucherSuffixView and VoucherRestartNumberingView name them).
 CREATE TABLE VoucherPrefix (PrefixID int IDENTITY(1,1) NOT NULL PRIMARY KEY, VTypeID int NULL, RestartFrom datetime NULL, Particulars nvarchar(255) NULL)
 GO
@@ -1212,7 +1212,7 @@ GO
 CREATE TABLE DiscountSchemeDetail (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, DiscountSchemeID int NULL, TypeOfScheme int NULL, SchemeItemID int NULL, Quantity decimal(18,4) NULL, Rate decimal(18,4) NULL)
 GO
 
--- 013 M3 stock item (s6stock): the opening balance (quantity, rate, value) and the options saved with the item.
+-- 013 stock item: the opening balance (quantity, rate, value) and the options saved with the item.
 ALTER TABLE tblStockItem ADD Openingbalance decimal(18,4) NULL
 GO
 ALTER TABLE tblStockItem ADD Openingrate decimal(18,4) NULL
@@ -1235,7 +1235,7 @@ ALTER TABLE tblStockItem ADD TrackSerialNumbers bit NULL
 GO
 
 -- ===================================================================================
--- Set s6smart (011 S1 smart lists, GridDataProvider's list queries): the columns and views the
+-- 011 smart lists (GridDataProvider's list queries): the columns and views the
 -- currency, cost category, cost-centre class, cost centre, group, ledger, project and
 -- transaction lists name, over the tables where their rows live (tblCurrency, CostCategory,
 -- CostCentreClass, CostCentre, CostCentreAllocation, [Group], LEDGER, Project, Vouchers,
@@ -1280,7 +1280,7 @@ GO
 CREATE VIEW Voucher_Bank_Table AS SELECT VouchersID AS TID, CAST(NULL AS nvarchar(255)) AS [Bank Name], CAST(NULL AS nvarchar(50)) AS [Branch Code], CAST(NULL AS nvarchar(50)) AS [Exchange Code], ChequeNumber AS [Cheque No], CAST(NULL AS datetime) AS [Instrument Date], CAST(NULL AS nvarchar(50)) AS [Currency], CAST(NULL AS nvarchar(50)) AS TT, CAST(NULL AS decimal(18,4)) AS Charges, CAST(NULL AS decimal(18,6)) AS [Exchange Rate] FROM Vouchers
 GO
 
--- s6vsweep (012 vouchers sweep): memorized documents and their reminders (012 MemorizeDAL, ReminderDate,
+-- 012 vouchers: memorized documents and their reminders (012 MemorizeDAL, ReminderDate,
 -- MemorizedDocumentList); a sales voucher's due date and the agent earning commission on it (012
 -- DBTransactions.GetCommissionSalesVouchers, commission journal).
 CREATE TABLE MemorizedDocuments (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, DocumentName nvarchar(255) NULL, RemindMe bit NULL, HowOften nvarchar(50) NULL, StartDate datetime NULL, VoucherID int NULL, TotalAmount decimal(18,4) NULL)
@@ -1290,7 +1290,7 @@ GO
 ALTER TABLE Vouchers ADD AgentID int NULL
 GO
 
--- s6rep (001 reports): the session's report tables the voucher register (frmVoucherRegister) counts and names
+-- 001 reports: the session's report tables the voucher register (frmVoucherRegister) counts and names
 -- with the %t prefix (ReplaceTag/GetTempPrefix "tmp"): live vouchers, cancelled vouchers, voucher types.
 CREATE VIEW tmpVoucher AS SELECT * FROM Vouchers WHERE IsCancelled = 0
 GO
@@ -1299,7 +1299,7 @@ GO
 CREATE VIEW tmpVchType AS SELECT VoucherTypesID AS Type_ID, Name FROM VoucherTypes
 GO
 
--- w12 (013 masters M1-M16): the rates-of-exchange screen's currency tables (013 frmRateOfExchange.GetFillSQL:
+-- 013 masters: the rates-of-exchange screen's currency tables (013 frmRateOfExchange.GetFillSQL:
 -- tblStatutoryCurrency, tblCurrencySymbol, tblCurrencyFormat over tblCurrency, the standard rate its latest
 -- StandardExchangeRate) and its functions: VaryCurr, a currency's change on a date (its buying rate that day
 -- less the standard rate, else the standard rate less its selling rate), VarCurr (the currency is in use that
@@ -1332,7 +1332,7 @@ BEGIN
     RETURN @Value
 END
 GO
--- w12: the statutory masters' records and rate rows (013 StatutoryMasterRows: a screen's text fields and
+-- The statutory masters' records and rate rows (013 StatutoryMasterRows: a screen's text fields and
 -- its rate grid's columns); service categories are the ledger's service tax categories (ServiceTaxCategory).
 CREATE TABLE NatureOfGoods (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(255) NULL, Section nvarchar(50) NULL, PaymentCode nvarchar(50) NULL)
 GO
@@ -1362,7 +1362,7 @@ CREATE TABLE FBTCategory (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarch
 GO
 CREATE TABLE FBTCategoryRate (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, MasterID int NULL, AssesseeCategory nvarchar(255) NULL, ApplicableFrom nvarchar(50) NULL, EligiblePercentage nvarchar(50) NULL)
 GO
--- w12: a ledger's credit limit and due days (013 frmCreditLimit, Ledger.CreditLimit/BillCreditPeriod) and the
+-- A ledger's credit limit and due days (013 frmCreditLimit, Ledger.CreditLimit/BillCreditPeriod) and the
 -- other values of the ledger screen its entity keeps (Ledger: bill-wise, cost centres, inventory values
 -- affected, tax numbers, bank account).
 ALTER TABLE LEDGER ADD CreditLimit decimal(18,4) NULL
@@ -1383,13 +1383,13 @@ ALTER TABLE LEDGER ADD VATTINNumber nvarchar(50) NULL
 GO
 ALTER TABLE LEDGER ADD BankDetails nvarchar(100) NULL
 GO
--- w12: a customer's address (013 frmCustomerLedger; the fields of LedgerAddressDetail).
+-- A customer's address (013 frmCustomerLedger; the fields of LedgerAddressDetail).
 ALTER TABLE LedgerAddressDetail ADD Company nvarchar(255) NULL, ContactPerson nvarchar(255) NULL, Address nvarchar(1000) NULL, City nvarchar(100) NULL, State nvarchar(100) NULL, PinCode nvarchar(20) NULL, Country nvarchar(100) NULL, BusinessPhone nvarchar(50) NULL, BusinessPhoneOptional nvarchar(50) NULL, MobileNo nvarchar(50) NULL, Fax nvarchar(50) NULL, EMail nvarchar(100) NULL, HomePhone nvarchar(50) NULL, HomePhone2 nvarchar(50) NULL
 GO
--- w12: the discount (percent) of an item's rate in a price list (013 frmPriceList).
+-- The discount (percent) of an item's rate in a price list (013 frmPriceList).
 ALTER TABLE Price_List_Item ADD Discount decimal(18,4) NULL
 GO
--- w16 (001 reports R1-R23): the lists the report options dialogs fill (ledgers of a group, or all
+-- 001 reports: the lists the report options dialogs fill (ledgers of a group, or all
 -- with -1; groups).
 CREATE PROCEDURE usp_RCP_DayBook_Get @iGroupID int AS
 SELECT ID, Name FROM LEDGER WHERE @iGroupID = -1 OR ParentID = @iGroupID ORDER BY Name
@@ -1412,13 +1412,13 @@ ALTER TABLE Vouchers ADD BankDate datetime NULL
 GO
 CREATE VIEW trnVoucher AS SELECT VouchersID AS VchId, BankDate, ChequeNumber AS ChequeNo FROM Vouchers
 GO
--- w10 (010 shell and 004 core): the scheduled tasks and their triggers (004 ScheduledTasks, DSTasks), the
+-- 010 shell and 004 core: the scheduled tasks and their triggers (004 ScheduledTasks, DSTasks), the
 -- reminders the calendar's appointments make and the main window's timer runs.
 CREATE TABLE Tasks (TaskName nvarchar(255) NOT NULL PRIMARY KEY, ID int NULL, Type int NULL, Comment nvarchar(1000) NULL, AccountInformation nvarchar(255) NULL, ApplicationName nvarchar(255) NULL, Creator nvarchar(255) NULL, Flags nvarchar(255) NULL, IsSystem bit NULL, Parameters varbinary(max) NULL, Priority int NULL, TaskFlags int NULL, WorkingDirectory nvarchar(255) NULL)
 GO
 CREATE TABLE Triggers (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, TaskName nvarchar(255) NOT NULL, Type int NULL, Enabled bit NULL, StartTime datetime NULL, LastTimeShown datetime NULL, BeginDate datetime NULL, EndDate datetime NULL, [Count] int NULL, Days int NULL, DaysInterval int NULL, DaysOfTheWeek int NULL, Flags int NULL, Months int NULL, RandomSecondsInterval int NULL, SecondsDuration float NULL, SecondsInterval float NULL, WeeksInterval int NULL, WhichWeek int NULL)
 GO
--- w18 (003 payroll): the payroll masters (employees and their class history, attendance types, categories, departments,
+-- 003 payroll: the payroll masters (employees and their class history, attendance types, categories, departments,
 -- grades, locations, weekly offs, leave and loan types), allowance/deduction heads with their formulas
 -- and slabs, employee loans with their repayments, daily attendance (D_Attendance_Daily, written by
 -- the procedures of 003 Attendance), the payroll settings and periods, and the payroll gallery's
@@ -1523,11 +1523,11 @@ INSERT INTO tblRightsMenus (fldID, fldText, fldFeature, fldEvent, fldParentMenu)
 ('{ec557fff-ef57-4461-a20f-1fde26e61b8a}', 'Holiday Calendar', 'HolidayMaster', 'frmPayrollMasters', 'mnuPayrollMasters'),
 ('{9036BEF8-C366-4fa9-8BCF-25B64394DCBB}', 'Pay Slip', '', 'frmPaySlip', 'mnuPayrollSetup')
 GO
--- w14 (012 voucher entry): a voucher's attached files, kept under the voucher's Guid (012 frmAttachments,
+-- 012 voucher entry: a voucher's attached files, kept under the voucher's Guid (012 frmAttachments,
 -- frmDisplayAttachments): file name, extension, the file's path and a description.
 CREATE TABLE ATTACHMENTS (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, GUID nvarchar(50) NULL, FILENAME nvarchar(255) NULL, EXTENSION nvarchar(20) NULL, SERVERFILENAME nvarchar(1000) NULL, DESCRIPTION nvarchar(255) NULL)
 GO
--- w11 (a new company's own data, issue 11 item 2): the primary account groups and their usual sub-groups, and
+-- A new company's own data: the primary account groups and their usual sub-groups, and
 -- the primary voucher types with their kinds.
 -- Account groups ([Group]): GroupID is the group's position index as the code numbers it (013 General1
 -- GroupPositionIndex, 019 Group.ePositonIndex: Capital Account 10 ... Sundry Debtors 200 ... Indirect Expenses
@@ -1601,14 +1601,14 @@ INSERT INTO VoucherTypes (VoucherTypesID, VoucherTypesAbbr, Name) VALUES
  (24, 'Jrnl', 'TDS Journal'), (25, 'Pymt', 'TDS Payment'), (26, 'Stk Jrnl', 'Manufacturing Journal'), (304, 'Exc Pymt', 'Excise Payment')
 SET IDENTITY_INSERT VoucherTypes OFF
 GO
--- w17 (001 reports R24-R46): the stock lines of live vouchers as the inventory, order and statutory
+-- 001 reports: the stock lines of live vouchers as the inventory, order and statutory
 -- reports read them: each item line (InventoryAllocation) with its voucher, voucher type and kind
 -- (VoucherType.TypeOfVoucher), stock item, godown (its first batch line), and Direction: 1 goods in
 -- (its ledger line is a debit: purchase, credit note, receipt note, rejections in), -1 goods out
 -- (a credit: sales, debit note, delivery note, rejections out), 0 for kinds that move no stock
 -- (orders, quotations, indents, plans, memos); a line with no ledger (stock and manufacturing journals,
 -- physical stock: 007 StockLines) goes in when IsDeemedPositive; OrderNo is the order an invoice names (InvoiceOrderList).
--- (w15) an item line with no ledger keeps its side: 1 for a destination / inward line.
+-- An item line with no ledger keeps its side: 1 for a destination / inward line.
 ALTER TABLE InventoryAllocation ADD IsDeemedPositive bit NULL
 GO
 CREATE VIEW StockVoucherLines AS
@@ -1623,7 +1623,7 @@ FROM InventoryAllocation i INNER JOIN Vouchers v ON v.VouchersID = i.VouchersID
 LEFT JOIN VoucherType t ON t.VoucherType_Id = v.VoucherTypesID LEFT JOIN tblStockItem s ON s.ID = i.StockItemsID
 WHERE v.IsCancelled = 0 AND v.IsOptional = 0
 GO
--- w19s (011 smart lists, restore, pivots; 008 charts): the ledger list's [Name Of Ledger] is the
+-- 011 smart lists, restore, pivots; 008 charts: the ledger list's [Name Of Ledger] is the
 -- ledger's Name (the masters and the bridge write Name); the rows deleted from
 -- the smart lists, kept for Restore Deleted Data (table, row as XML; Export = 1 until restored).
 ALTER TABLE LEDGER DROP COLUMN [Name Of Ledger]
@@ -1650,10 +1650,10 @@ GO
 -- (GetFieldCaption of its display fields ITEM.Part_No, ITEM.Name).
 ALTER PROCEDURE Smart_List_Barcode_GetItems AS SELECT Part_No AS [Part No], Name FROM ITEM
 GO
--- w15 (012 the other voucher windows: stock, manufacturing and physical stock journals, POS, commission,
+-- 012, the other voucher windows (stock, manufacturing and physical stock journals, POS, commission,
 -- excise, quick payments, additional cost, recurring vouchers): the item lines of a voucher without ledgers
 -- (007 StockLines: InventoryAllocation under ledger 0) keep their side in InventoryAllocation.IsDeemedPositive
--- (1 for a destination / inward line; added before the w17 view StockVoucherLines, which reads it).
+-- (1 for a destination / inward line; added before the view StockVoucherLines, which reads it).
 -- A ledger's type (012 frmPOS: 0 normal, 1 bill-wise tax ledgers it creates under Duties & Taxes).
 ALTER TABLE LEDGER ADD LedgerType int NULL
 GO
@@ -1662,8 +1662,8 @@ GO
 CREATE VIEW SALESTYPE AS SELECT ID AS SALESTYPECODE, Name AS SALESTYPEDESC, LedgerID FROM tblTender
 GO
 
--- w13 (013 master tools on the tables the screens write: the Excel ledger list reads the ledgers
--- the ledger screen keeps in LEDGER)
+-- 013 master tools on the tables the screens write: the Excel ledger list reads the ledgers
+-- the ledger screen keeps in LEDGER.
 DROP TABLE S_MST_LEDGER
 GO
 CREATE VIEW S_MST_LEDGER AS SELECT ID AS MNUMBER, Name AS Lm_Name FROM LEDGER
@@ -1685,7 +1685,7 @@ GO
 CREATE TABLE Taxes (Tax_ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, TaxName nvarchar(255) NULL, Active bit NULL)
 GO
 
--- w14 (012 voucher entry, continued): the print definitions a voucher prints with (012 GridContainerNew.GetInvoiceParameters):
+-- 012 voucher entry: the print definitions a voucher prints with (012 GridContainerNew.GetInvoiceParameters):
 -- margins and page width/height in tenths of a millimetre, paper name, orientation, printer; a voucher without one prints on A4.
 CREATE TABLE PrintDefinitionDetails (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, leftmargin int NULL, rightmargin int NULL, topmargin int NULL, bottommargin int NULL, pagesize nvarchar(50) NULL, width int NULL, height int NULL, orientation nvarchar(20) NULL, printer nvarchar(255) NULL)
 GO
@@ -1707,7 +1707,7 @@ CREATE TABLE tLedConDis_Trn (LedConDis_Id int IDENTITY(1,1) NOT NULL PRIMARY KEY
 GO
 CREATE TABLE belmeVelMst_Stock (ItemCode int NOT NULL PRIMARY KEY, SellingRate decimal(18,4) NULL, PurchaseRate decimal(18,4) NULL, SellingDiscount decimal(18,4) NULL, PurchaseDiscount decimal(18,4) NULL)
 GO
--- w18b (003 payroll, the rest): a leave type's encashment, carry-forward and half-day rules (frmLeave,
+-- 003 payroll: a leave type's encashment, carry-forward and half-day rules (frmLeave,
 -- names as 003 LeaveDataset's leave master).
 ALTER TABLE LeaveMaster ADD Encashment bit NOT NULL DEFAULT 0
 GO
@@ -1740,7 +1740,7 @@ BEGIN
     DELETE FROM D_Attendance_Details WHERE D_Attendance_DailyID = @D_Attendance_DailyID
 END
 GO
--- w16b (001 reports R1-R23, stock summary): the stock movements the stock valuation works through
+-- 001 stock summary: the stock movements the stock valuation works through
 -- (004 GetStockVouchers, ValuationMethodFactory): each item's opening balance (tblStockItem, dated
 -- before any voucher), then the stock lines of live vouchers, inward positive at their rate, outward
 -- negative (valued by the method).
@@ -1749,7 +1749,7 @@ SELECT ID AS StockItemID, CAST('1900-01-01' AS datetime) AS VoucherDate, Opening
 UNION ALL
 SELECT StockItemsID, VoucherDate, Direction * Quantity, CASE WHEN Direction = 1 THEN Rate ELSE 0 END, CASE WHEN Direction = 1 THEN Amount ELSE 0 END, CAST(NULL AS nvarchar(50)) FROM StockVoucherLines WHERE Direction <> 0
 GO
--- w12b (013 masters M1-M16, part 2): the stock item's group and category (013 StockItem.ParentGroupID/
+-- 013 masters: the stock item's group and category (013 StockItem.ParentGroupID/
 -- CategoryID; its units are UnitID/AlternateID); the primary stock group every group sits under
 -- (013 Constants.PRIMARY_STOCK_GROUP_ID = 1, StockGroup.InternalSave).
 ALTER TABLE tblStockItem ADD Parentgroupid int NULL
@@ -1760,7 +1760,7 @@ SET IDENTITY_INSERT StockGroup ON;
 INSERT INTO StockGroup (StockGroupID, Name, ParentID) VALUES (1, 'Primary', 0)
 SET IDENTITY_INSERT StockGroup OFF
 GO
--- w12b: the re-order levels of the items (013 frmReorderLevel: lib/Items/GetReorderLevelData.sql, Save) and
+-- The re-order levels of the items (013 frmReorderLevel: lib/Items/GetReorderLevelData.sql, Save) and
 -- the lists its grid names: periods (019 eReOrderPeriod), proportion types, priorities (RangeID).
 CREATE TABLE [Period] (Per_PeriodID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Per_PeriodName nvarchar(50) NULL)
 GO
@@ -1772,7 +1772,7 @@ CREATE TABLE tblReorderLevel (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, ItemID 
 GO
 INSERT INTO [Period] (Per_PeriodName) VALUES ('Days'), ('Months'), ('Weeks'), ('Years')
 GO
--- w12b: a scenario's voucher types are written as fkPrimaryID and read back as pkPrimaryID (013 frmScenario
+-- A scenario's voucher types are written as fkPrimaryID and read back as pkPrimaryID (013 frmScenario
 -- InternalSave, FillIncludeExcludeList): the one value under both names.
 ALTER TABLE tblScenario_Include DROP COLUMN pkPrimaryID
 GO
@@ -1782,7 +1782,7 @@ ALTER TABLE tblScenario_Exclude DROP COLUMN pkPrimaryID
 GO
 ALTER TABLE tblScenario_Exclude ADD pkPrimaryID AS CAST(fkPrimaryID AS int)
 GO
--- w19t (011 smart lists, restore): the ledger and group lists' Symbol is the record's ID (as the other
+-- 011 smart lists, restore: the ledger and group lists' Symbol is the record's ID (as the other
 -- lists' Symbol), the group list's Parent the parent group's Symbol (the lists add the addresses and
 -- the parent's name); a voucher deleted from the voucher window kept for Restore Deleted Data (TCHBU:
 -- its number and its rows as XML).
@@ -1796,15 +1796,15 @@ ALTER TABLE [Group] ADD Symbol AS CAST(GroupID AS nvarchar(50)), Parent AS CAST(
 GO
 ALTER TABLE TCHBU ADD VoucherNumber nvarchar(50) NULL, RowData nvarchar(max) NULL
 GO
--- w17b (001 reports R24-R46, more): the ageing styles the stock ageing options list
+-- 001 reports: the ageing styles the stock ageing options list
 -- (001 DlgCRStockAgeing.FillAgeingStyleCombo): the one the report ages by (Datas.StockAgeingAnalysisManager).
 CREATE PROCEDURE spAPReportsGetAgeingStyleInfo AS SELECT 1 AS StyleID, 'Days: 0-30, 31-60, 61-90, 91-180, over 180' AS AgeingName
 GO
--- w17b: the stock items as the excise stock register's options list them (001 DlgCRExciseStockRegister: T_STOCKITEM).
+-- The stock items as the excise stock register's options list them (001 DlgCRExciseStockRegister: T_STOCKITEM).
 CREATE VIEW T_STOCKITEM AS SELECT ID AS StockItemID, Name AS ItemName FROM tblStockItem
 GO
 
--- w15b (012 the other voucher windows, continued: the excise payment's save through frmVoucherBase):
+-- 012, the excise payment's save through frmVoucherBase:
 -- an accounting line written on its own (InsertAccountingAllocations) keeps the line it offsets
 -- (ParentID), its narration, accrual date and instrument; the debit/credit pairs of the entry
 -- (InsertVoucherDebitCreditDetails) and the excise position of its lines (frmExcisePymtRcptNew).
@@ -1823,12 +1823,12 @@ GO
 CREATE TABLE tTransactionsExcisePosition (tTransactionsExcisePositionID int IDENTITY(1,1) NOT NULL PRIMARY KEY, AccountingAllocationID int NULL, OtherAccountingAllocationID int NULL)
 GO
 
--- w16d (001 reports R4 interest; 013 ledger screen's interest settings): whether a ledger's interest
+-- 001 interest report; 013 ledger screen's interest settings: whether a ledger's interest
 -- calculation is on (013 Ledger.IsInterestOn, frmTestLedger's "Activate interest calculation"); its
 -- rate and method are its LedgerInterestDetail row (BillID = the ledger's ID).
 ALTER TABLE LEDGER ADD IsInterestOn bit NULL
 GO
--- w37 (012 manufacturing order, frmManufacturingProcessOrder / ManufacturingOrder): one order row per order
+-- 012 manufacturing order (frmManufacturingProcessOrder / ManufacturingOrder): one order row per order
 -- voucher (its Vouchers row) with the item made, quantity, routing, batch, expiry and status (NEWSTOCKITEMORDER);
 -- the statuses an order can have (NEWMOSTATUSMASTER, as 019 eStatus names them, which the screen shows back);
 -- the routings offered (ProcessMaster, read only); the items offered are the stock items, their class the
