@@ -83,7 +83,6 @@ Partial Public Class CompanyAccount
     '======== Filed Level Variables Ends ==================================
 
     Private Sub LoadSecurityDetailsDataset()
-        ''l 030714, Issue: 41416
         If adConnection.State = ADODB.ObjectStateEnum.adStateClosed Then
             ' Reopens the company only when the ADODB connection is closed; an open connection
             ' is reused as it is.
@@ -111,14 +110,11 @@ Partial Public Class CompanyAccount
     End Function
 
     Public Function GetSecurity(ByVal windowID As String) As ISecurityInfo Implements ICompanyAccount.GetSecurity
-        Dim securityInfo As ISecurityInfo
-
         ' On every call, window4 is handed this company's connection, opened again when it was
         ' closed, before SecurityDetail is asked.
         window4.anyAllActive_Window(CRA4.enuActiveArea.PC, False)
         window4.SetConnection = Connection()
-        securityInfo = window4.SecurityDetail(windowID, CRA4.enuActiveArea.PC)
-        Return securityInfo
+        Return window4.SecurityDetail(windowID, CRA4.enuActiveArea.PC)
     End Function
 
     Public Property Features() As IFeaturesType Implements ICompanyAccount.Features
@@ -149,7 +145,6 @@ Partial Public Class CompanyAccount
     End Sub
 
     Public Sub SaveFeaturesToDatabase(Optional ByVal bRaiseEvent As Boolean = True) Implements ICompanyAccount.SaveFeaturesToDatabase
-        ''l 030714, Issue: 41416
         If adConnection.State = ADODB.ObjectStateEnum.adStateClosed Then
             OpenCompany()
         End If
@@ -204,12 +199,9 @@ Partial Public Class CompanyAccount
 
     Public Property TDSDetails() As ITDSType Implements ICompanyAccount.TDSDetails
         Get
-            Dim OTDSDetails As ITDSType
             ' The TDS details are loaded again on every read; assigning stores them, where
             ' LoadTDSDetails reads them.
-            OTDSDetails = LoadTDSDetails(Me)
-
-            Return OTDSDetails
+            Return LoadTDSDetails(Me)
         End Get
         Set(ByVal Value As ITDSType)
             Value.Save("CompanyConfiguration", "TDSDetails")
@@ -218,9 +210,7 @@ Partial Public Class CompanyAccount
 
     Public Property TCSDetails() As ITCSDetails Implements ICompanyAccount.TCSDetails
         Get
-            Dim oTCSDetails As ITCSDetails
-            oTCSDetails = LoadTCSDetails(Me)
-            Return oTCSDetails
+            Return LoadTCSDetails(Me)
         End Get
         Set(ByVal Value As ITCSDetails)
             Value.Save()
@@ -446,7 +436,6 @@ Partial Public Class CompanyAccount
 
         Dim Sql As String
         Dim lUserCount As Integer
-        ''l 030714, Issue: 41416
         If adConnection.State = ADODB.ObjectStateEnum.adStateClosed Then
             OpenCompany()
         End If
