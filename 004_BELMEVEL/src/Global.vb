@@ -57,9 +57,7 @@ Public Module [Global]
         Dim AP As String = GetApplicationDataPath()
 
         Dim CompanyDB As String = gCompany.Database
-        Dim Path As String = AP & "\Data\" & CompanyDB & "\" & CompanyDB & ".cfg"
-
-        Return Path
+        Return AP & "\Data\" & CompanyDB & "\" & CompanyDB & ".cfg"
 
     End Function
 
@@ -314,14 +312,13 @@ Public Module [Global]
         newFTGc = CInt(alpha * foreColor.G) + CInt((1 - alpha) * backgroundColor.G)
         newFTBc = CInt(alpha * foreColor.B) + CInt((1 - alpha) * backgroundColor.B)
 
-        Return Drawing.Color.FromArgb(CInt(newFTRc), CInt(newFTGc), CInt(newFTBc))
+        Return Drawing.Color.FromArgb(newFTRc, newFTGc, newFTBc)
 
     End Function
 
     Public Function GetApplicationDataPath() As String
 
-        Dim AP As String = Application.StartupPath
-        Return AP
+        Return Application.StartupPath
 
     End Function
 
@@ -564,10 +561,7 @@ Public Module [Global]
             BarCodeNum(i Mod 8) = CByte((CInt(BarCodeNum(i Mod 8)) + vGuid(i)) Mod Bits)
         Next i
 
-        Dim BarCodeNumber As Long
-        BarCodeNumber = CLng((CLng(BarCodeNum(7) - 1) * 100000) + (CLng(BarCodeNum(6) - 1) * 10000) + (CLng(BarCodeNum(5) - 1) * 100))
-
-        Return BarCodeNumber
+        Return (CLng(BarCodeNum(7) - 1) * 100000) + (CLng(BarCodeNum(6) - 1) * 10000) + (CLng(BarCodeNum(5) - 1) * 100)
 
     End Function
 

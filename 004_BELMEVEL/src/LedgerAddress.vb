@@ -12,10 +12,7 @@ Friend Class FiscalPeriod
     ''' The query is always the same.
     ''' </summary>
     Public Function DataQuery() As String Implements BELMEVEL.ILookupDataProvider.DataQuery
-        Dim lQuery As String
-        lQuery = "Select AccountingPeriodID, FiscalPeriod from tblaccountingperiods"
-
-        Return lQuery
+        Return "Select AccountingPeriodID, FiscalPeriod from tblaccountingperiods"
     End Function
     Public ReadOnly Property FormTitle() As String Implements BELMEVEL.ILookupDataProvider.FormTitle
         Get

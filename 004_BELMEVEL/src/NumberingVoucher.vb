@@ -60,14 +60,11 @@ Public Class NumberingVoucher
     Private Function RemoveProvider(ByVal connectionString As String) As String
         ' Removes the Provider part from the connection string
         ' strip out "Provider" clause from connection string
-        Dim tmpConnStr As String
         Dim exp As String
         ' build regular expression used to strip provider from connection string
         exp = "((?<=^)|(?<=;))\s*" + "Provider" + "\s*=.*?(;|$)"
         ' strip out "Provider" clause from connection string
-        tmpConnStr = Regex.Replace(connectionString, exp, "", RegexOptions.IgnoreCase)
-
-        Return tmpConnStr
+        Return Regex.Replace(connectionString, exp, "", RegexOptions.IgnoreCase)
     End Function
 #End Region
 

@@ -36,8 +36,8 @@ Public Class ValuationHelper
         stockValuation = GetStockValuationDetails(criteria, UtilityLibrary.GetCompanyValuationMethod())
         ' When no details come back, tblStockItems is left unchanged.
         If stockValuation IsNot Nothing Then
-            Dim sixResult As String = mDBQ.ExecuteNonQuery("Update COMPANY..tblStockItems SET PurchaseRate = '" & stockValuation.ConsumptionRate & "', ClosingValue = '" & stockValuation.ClosingValue & "' WHERE StockItemID = " & stockItemID)
-            If sixResult = "E" Then Throw New Exception("Failed to update stock value of Stock Item ID: " & stockItemID)
+            Dim updateResult As String = mDBQ.ExecuteNonQuery("Update COMPANY..tblStockItems SET PurchaseRate = '" & stockValuation.ConsumptionRate & "', ClosingValue = '" & stockValuation.ClosingValue & "' WHERE StockItemID = " & stockItemID)
+            If updateResult = Constants.CStrE Then Throw New Exception("Failed to update stock value of Stock Item ID: " & stockItemID)
         End If
 
     End Sub

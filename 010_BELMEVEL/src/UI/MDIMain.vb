@@ -76,8 +76,7 @@ Partial Public Class MDIMain
 
     <DebuggerHidden()> _
     Private Function GetUniqueIdentifier() As String
-        Dim strid As String = "1"
-        Return strid
+        Return "1"
     End Function
 
     <DebuggerHidden()> _

@@ -146,7 +146,7 @@ Public Class MyList
         ' Staying on the same row leaves it highlighted. Only a row the pointer has left is
         ' cleared.
         If oldIndex <> mHoverIndex AndAlso oldIndex >= 0 AndAlso oldIndex < mIRowCollection.Count Then
-            row = CType(mIRowCollection(oldIndex), IRow)
+            row = mIRowCollection(oldIndex)
             row.Highlight = False
             Me.Invalidate(New Rectangle(0, CInt(row.Top), Me.Width, row.Height))
 
@@ -200,7 +200,7 @@ Public Class MyList
 
         While iRowIndex < mIRowCollection.Count
 
-            Dim row As IRow = CType(mIRowCollection(iRowIndex), IRow)
+            Dim row As IRow = mIRowCollection(iRowIndex)
             If row.Visible = True Then
                 ' Tops rise with the index, so the first row below the visible area ends the loop.
                 If row.Top > Me.VisibleRectangle.Bottom Then

@@ -61,8 +61,7 @@ Friend Class frmPage2
     End Function
 
     Public Function PreviousPage() As String Implements Global.BELMEVEL.IWizardPage.PreviousPage
-        Dim title As String = "P1"
-        Return title
+        Return "P1"
     End Function
 
     Public Sub OnActivate() Implements Global.BELMEVEL.IWizardPage.OnActivate

@@ -40,20 +40,20 @@ Partial Friend Class frmPage3 : Inherits BaseSAPage : Implements IWizardPage
     Private Sub GridLoad()
         'Populate Grid
         Dim tblFiscalPeriods As DataTable = SmartFramework.Schema.FiscalPeriod.All
-        Dim enumator As IEnumerator = tblFiscalPeriods.Rows.GetEnumerator
+        Dim enumerator As IEnumerator = tblFiscalPeriods.Rows.GetEnumerator
         Dim rowIndex As Integer = 1
         Dim iCount As Integer = tblFiscalPeriods.Rows.Count
         grd.SuspendLayout()
         ' Data rows are filled from row 1, so the grid needs one row more than the table has.
         grd.RowCount = iCount + 1
-        Do While enumator.MoveNext
-            Dim Row As DataRow = CType(enumator.Current, DataRow)
+        Do While enumerator.MoveNext
+            Dim Row As DataRow = CType(enumerator.Current, DataRow)
             With grd
-                .SetText(rowIndex, Ecol.FiscalPeriod, CType(Row("FiscalPeriodID").ToString, String))
-                .SetText(rowIndex, Ecol.Description, CType(Row("FiscalPeriod").ToString, String))
-                .SetText(rowIndex, Ecol.StartDate, CType(Row("StartDate").ToString, String))
-                .SetText(rowIndex, Ecol.EndDate, CType(Row("EndDate").ToString, String))
-                .SetText(rowIndex, Ecol.Extra, CType(Row("ID").ToString, String))
+                .SetText(rowIndex, Ecol.FiscalPeriod, Row("FiscalPeriodID").ToString)
+                .SetText(rowIndex, Ecol.Description, Row("FiscalPeriod").ToString)
+                .SetText(rowIndex, Ecol.StartDate, Row("StartDate").ToString)
+                .SetText(rowIndex, Ecol.EndDate, Row("EndDate").ToString)
+                .SetText(rowIndex, Ecol.Extra, Row("ID").ToString)
             End With
             rowIndex += 1
         Loop
