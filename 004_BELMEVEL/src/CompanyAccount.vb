@@ -811,8 +811,7 @@ InvalidActiveCompanyKey:
             If bIsSql Then
                 sSql = "Authentication"
             End If
-            ' State 0 is adStateClosed.
-            If Not rs.State = 0 Then
+            If Not rs.State = ADODB.ObjectStateEnum.adStateClosed Then
                 Return rs(sSql).Value = 0
             End If
         End If
