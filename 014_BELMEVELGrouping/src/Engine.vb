@@ -141,7 +141,7 @@ Public Class Engine
     Private Sub CreateFilteredPrimaryGroupObject()
         Dim r As IEnumerable
 
-        r = CType(mFilteredRecords, IEnumerable)
+        r = mFilteredRecords
 
         ' Do not leave any group at level 0
         If Me.mGroupBy.Count = 0 Then Exit Sub
@@ -156,7 +156,7 @@ Public Class Engine
         Dim g As GroupRow
         Dim groupField As System.Reflection.PropertyInfo
         Dim lastField As System.Reflection.PropertyInfo
-        Dim mMemberList2 As IEnumerable
+        Dim rows As IEnumerable
         Dim fRecords As IProperty
         Dim r As Object
 
@@ -164,15 +164,15 @@ Public Class Engine
         ' We wouldn't have a group row for the last grouping field
         ' as leaf level group records will not be aggregated for
         ' summaries
-        lastField = CType(fieldDict.Item(mGroupBy(mGroupBy.Count - 1)), System.Reflection.PropertyInfo)
+        lastField = fieldDict.Item(mGroupBy(mGroupBy.Count - 1))
 
         ' The data source must implement both IPropertyList and IProperty, or these casts
         ' throw InvalidCastException.
-        mMemberList2 = CType(CType(Me.mDataSource, IPropertyList).List, IEnumerable)
+        rows = CType(Me.mDataSource, IPropertyList).List
         fRecords = CType(mDataSource, IProperty)
 
         ' Group rows for level 1 to n need to be created
-        For Each row As DataRowView In mMemberList2
+        For Each row As DataRowView In rows
 
             Dim rf As RecordFilter
             Dim fld As String = CStr(row.Row.Item(0))
@@ -206,9 +206,9 @@ Public Class Engine
         Dim sd As SummaryDescriptor
 
         Summaries = mPrimaryGroup.SummaryRow.Summaries
-        sd = CType(Summaries.Item(index), SummaryDescriptor)
+        sd = Summaries.Item(index)
         g.SummaryRow.Summaries.Add(sd.Name, sd.Field, sd.CreateSummary)
-        g.SummaryRow.Summaries.Item(index).SummaryObject = CType(sd.CreateSummary(), SummaryBase)
+        g.SummaryRow.Summaries.Item(index).SummaryObject = sd.CreateSummary()
     End Sub
 
     ''' <summary>
@@ -260,19 +260,19 @@ Public Class Engine
         ' This local shadows the field of the same name. The field is replaced only at the
         ' end, so a throw partway through leaves the previous filtered list in place.
         Dim mFilteredRecords As New ArrayList
-        Dim mMemberList2 As IEnumerable
+        Dim rows As IEnumerable
         Dim fRecords As IProperty
         Dim res As Boolean
 
         ' Filters test the DataRowView, but what IProperty.GetValue returns for that row is
         ' what gets stored.
-        mMemberList2 = CType(CType(mDataSource, IPropertyList).List, IEnumerable)
+        rows = CType(mDataSource, IPropertyList).List
         fRecords = CType(mDataSource, IProperty)
 
         Dim r As DataRowView
         ' Every item must be a DataRowView. The typed loop variable throws
         ' InvalidCastException on anything else.
-        For Each r In mMemberList2
+        For Each r In rows
             res = True
             ' Filters are ANDed, and the first failing one ends the check. An empty filter
             ' list lets every record through. RecordFilters must not be Nothing.
@@ -413,12 +413,12 @@ Public Class Engine
         ' be out of range and throw. A name not in GroupBy gives IndexOf -1, so the first
         ' field is used. A child of the same name is made only once.
         Dim r As GroupRow
-        Dim q As String
+        Dim childName As String
 
         ' The child is named by the record's value of the next group-by field
-        q = GetValue(Me.mGroupBy(Me.mGroupBy.IndexOf(groupByFieldName) + 1), record).ToString
-        If parentGroup.GroupRowCollection.Exists(Function(x) x.Name = q) Then Exit Sub
-        r = New GroupRow(Me, q)
+        childName = GetValue(Me.mGroupBy(Me.mGroupBy.IndexOf(groupByFieldName) + 1), record).ToString
+        If parentGroup.GroupRowCollection.Exists(Function(x) x.Name = childName) Then Exit Sub
+        r = New GroupRow(Me, childName)
         For i As Integer = 0 To mSummaries.Count - 1
             CreateSummaries(r, i)
         Next
