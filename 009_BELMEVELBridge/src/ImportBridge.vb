@@ -44,10 +44,10 @@ Public Class ImportBridge
             If mYearStart <> Nothing Then UpdateFinancialYearDate()
             If MasterXMLPath <> "" Then
                 LoadXMLforMaster(MasterXMLPath)
-                InsertsMasterRecords()
+                InsertMasterRecords()
             End If
             If TransactionXMLPath <> "" Then
-                LoeadXMLforTransaction(TransactionXMLPath)
+                LoadXMLforTransaction(TransactionXMLPath)
                 InsertDayBookRecords()
             End If
         Finally
@@ -79,7 +79,7 @@ Public Class ImportBridge
         nsmgr.AddNamespace("UDF", "TallyUDF")
     End Sub
 
-    Private Sub InsertsMasterRecords()
+    Private Sub InsertMasterRecords()
         UnitofMeasure()
         Currency()
         CostCategory()
@@ -266,7 +266,7 @@ Public Class ImportBridge
     Private Sub storeStockItem(s As String)
 
     End Sub
-    Private Sub LoeadXMLforTransaction(ByVal CurrentXMLPath As String)
+    Private Sub LoadXMLforTransaction(ByVal CurrentXMLPath As String)
         navForTransaction = LoadNavigator(CurrentXMLPath)
         nsmgr = New XmlNamespaceManager(navForTransaction.NameTable)
         nsmgr.AddNamespace("UDF", "TallyUDF")

@@ -72,7 +72,7 @@ Public Class Master_Xml
         Return 0
     End Function
 
-    Private Function GetPosisionIndex(GroupID As Integer) As Integer
+    Private Function GetPositionIndex(GroupID As Integer) As Integer
         Return 0
     End Function
 

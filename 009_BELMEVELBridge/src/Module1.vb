@@ -111,13 +111,12 @@ Module Module1
         Dim sOpeningRate As String
         Dim sTrackingNumber As String
         ''' <summary>
-        ''' Despite the s prefix these three fields are Double. InventoryAllocationInfo keeps
-        ''' quantities and rate as String, so moving values between the two structures needs
-        ''' parsing.
+        ''' These three fields are Double. InventoryAllocationInfo keeps quantities and rate as
+        ''' String, so moving values between the two structures needs parsing.
         ''' </summary>
-        Dim sActualQty As Double
-        Dim sBilledQty As Double
-        Dim sBatchRate As Double
+        Dim dActualQty As Double
+        Dim dBilledQty As Double
+        Dim dBatchRate As Double
         Dim siDiscount As Single
         Dim cAmount As Decimal
         Dim cAddlAmount As Decimal

@@ -49,8 +49,7 @@ Partial Public Class frmWizard
         Try
             ' If this fails, the error is shown and balloon stays Nothing. Notify and
             ' ButtonHelp_Click use balloon without a check.
-            Dim bl As New BalloonCS.BalloonHelp("Valvivex Tips")
-            balloon = bl
+            balloon = New BalloonCS.BalloonHelp("Valvivex Tips")
         Catch ex As Exception
             Error_Msg(ex)
         End Try
@@ -430,12 +429,10 @@ errhandler:
     End Sub
     Private Sub NextStep()
         Dim bIsMaster As Boolean = False
-        Dim mMoveToStep As Integer
 
         ' There is no range check here. A step past WizardPageSequence.Count makes the list lookup
         ' throw, so Next must stay disabled on the last step.
-        mMoveToStep = currentStep + 1
-        GoToStep(mMoveToStep)
+        GoToStep(currentStep + 1)
 
         ' The balloon appears on entering step 2. It also appears on step 3, but only when import
         ' is selected.
