@@ -18,7 +18,7 @@ Friend Class CustomizePaymentAdvice
     Public Sub New(ByVal prop As ParamPaymentAdvice)
         ' Runs first so the controls exist before FillAllCombos and UpdateControls touch them.
         Me.InitializeComponent()
-        displayOptions = CType(prop, ParamPaymentAdvice)
+        displayOptions = prop
         Me.FillAllCombos()
 
         Me.UpdateControls(prop)

@@ -16,7 +16,7 @@ Friend Class CustomizePaysheet
 
     Public Sub New(ByVal prop As ParamPaysheet)
         Me.InitializeComponent()
-        displayOptions = CType(prop, ParamPaysheet)
+        displayOptions = prop
         Me.UpdateControls(prop)
     End Sub
     Public Function GetObjectToSerialize() As Object Implements IReportCustomizeDialog.GetObjectToSerialize

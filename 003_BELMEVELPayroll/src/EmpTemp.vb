@@ -64,30 +64,25 @@ Friend Class EmpTemp
     End Function
 
     Public Function GetEmployees(ByVal fromdate As Date, ByVal sQry As String) As DataTable
-        Dim empsTbl As DataTable
         Dim whereClause As String = " CompID = " & UserLoginInfo.CurrentUser.CompanyID
 
         If sQry <> String.Empty Then
             whereClause += sQry
         End If
-        empsTbl = UtilityMember.NumberSet.GetRecordsWithSpecifiedFields(" EmpID, EmployeeID,Title, FullName ", DBTables.GetTable(ConstTables.Employee), whereClause)
-        Return empsTbl
+        Return UtilityMember.NumberSet.GetRecordsWithSpecifiedFields(" EmpID, EmployeeID,Title, FullName ", DBTables.GetTable(ConstTables.Employee), whereClause)
     End Function
 
     Public Function GetEmployees(ByVal sQry As String, ByVal fromDate As Date, ByVal endDate As Date) As DataTable
-        Dim empsTbl As DataTable
         Dim whereClause As String = " EmployeeMaster.CompID = " & UserLoginInfo.CurrentUser.CompanyID
         whereClause += " and ((FullDate(EmployeeMaster.JoinDate) between " & UtilityMember.DateSet.FormatDateNew(fromDate.AddDays(-(fromDate.Day) + 1)) & " and " & UtilityMember.DateSet.FormatDateNew(fromDate.AddDays(-(fromDate.Day) + 1 + Date.DaysInMonth(fromDate.Year, fromDate.Month))) & ") or (FullDate(EmployeeMaster.JoinDate) <= " & UtilityMember.DateSet.FormatDateNew(fromDate.AddDays(-(fromDate.Day) + 1)) & "))"
         If sQry <> "" Then
             whereClause += sQry
         End If
-        empsTbl = UtilityMember.NumberSet.GetRecordsWithSpecifiedFields(DBTables.GetTableWithAlias(ConstTables.Employee, True) + "." + DBTables.GetFieldName("EmpID") + ", " + DBTables.GetFieldName("EmployeeID") + "," + DBTables.GetFieldName("Title") + "," + DBTables.GetFieldName("FullName") + ", " + DBTables.GetFieldName("IsOverTime"), DBTables.GetTableWithAlias(ConstTables.Employee), whereClause)
-        Return empsTbl
+        Return UtilityMember.NumberSet.GetRecordsWithSpecifiedFields(DBTables.GetTableWithAlias(ConstTables.Employee, True) + "." + DBTables.GetFieldName("EmpID") + ", " + DBTables.GetFieldName("EmployeeID") + "," + DBTables.GetFieldName("Title") + "," + DBTables.GetFieldName("FullName") + ", " + DBTables.GetFieldName("IsOverTime"), DBTables.GetTableWithAlias(ConstTables.Employee), whereClause)
     End Function
 
     Public Function GetAttendanceDetail(ByVal fromDate As Date, ByVal toDate As Date, ByVal empID As Integer) As DataTable
 
-        Dim attdTbl As DataTable
         Dim str As String
         Dim empQry As String
         Dim whereClause As String
@@ -111,15 +106,11 @@ Friend Class EmpTemp
             " AND EmployeeMaster.EmpID=" & empID & " And ( '" & fromDate & "' between EmployeeMaster.JoinDate and IsNull(EmployeeMaster.retiredate,'" & fromDate & "') or EmployeeMaster.JoinDate <= '" & fromDate & "' )"
 
 
-        attdTbl = objPayrollDBLayer.GetTable(DBTables.GetTableWithAlias(ConstTables.Employee, True), str)
-
-        Return attdTbl
+        Return objPayrollDBLayer.GetTable(DBTables.GetTableWithAlias(ConstTables.Employee, True), str)
 
     End Function
 
     Public Function GetAttendance(ByVal fromDate As Date, ByVal toDate As Date) As DataTable
-        Dim attdTbl As DataTable
-
         Dim str As String
         Dim empQry As String
         Dim whereClause As String
@@ -146,8 +137,7 @@ Friend Class EmpTemp
                " FROM EmployeeMaster " & _
                " WHERE " & whereClause
 
-        attdTbl = objPayrollDBLayer.GetTable(DBTables.GetTableWithAlias(ConstTables.Employee, True), str)
-        Return attdTbl
+        Return objPayrollDBLayer.GetTable(DBTables.GetTableWithAlias(ConstTables.Employee, True), str)
     End Function
 
     Public Function GetHolidays(ByVal fromDate As Date, ByVal toDate As Date) As DataTable
@@ -217,8 +207,6 @@ Friend Class EmpTemp
     End Sub
 
     Public Function GetAttendanceSummary(ByVal EmpID As Integer, ByVal FromDate As Date, ByVal ToDate As Date) As DataTable
-        Dim summaryTbl As DataTable
-
         Dim str As String
         Dim whereClause As String
 
@@ -236,9 +224,7 @@ Friend Class EmpTemp
                " FROM EmployeeMaster " & _
                " WHERE EmployeeMaster.EmpID = " & EmpID
 
-        summaryTbl = objPayrollDBLayer.GetTable(DBTables.GetTable(ConstTables.Attendance), str)
-
-        Return summaryTbl
+        Return objPayrollDBLayer.GetTable(DBTables.GetTable(ConstTables.Attendance), str)
 
     End Function
 

@@ -85,9 +85,7 @@ Public Class EmployeeClassList
     End Function
 
     Private Function InternalIsValid() As Boolean
-        Dim bIsValid As Boolean
-        bIsValid = True
-        Return bIsValid
+        Return True
     End Function
 
     ''' <summary>

@@ -213,9 +213,7 @@ Public Class EmployeeLoan
     ''' Returns True for every state, so validation never blocks a save.
     ''' </summary>
     Private Function InternalIsValid() As Boolean
-        Dim bIsValid As Boolean
-        bIsValid = True
-        Return bIsValid
+        Return True
     End Function
 
     ''' <summary>

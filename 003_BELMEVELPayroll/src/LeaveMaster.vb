@@ -28,7 +28,6 @@ Friend Class LeaveMaster
 
     Public Function GetAddRate(ByVal empID As Integer, ByVal LeaveID As Integer, ByVal Month As Integer, ByVal Year As Integer) As DataTable
 
-        Dim rateTbl As DataTable
         Dim rate() As Object
         Dim str As String
 
@@ -44,15 +43,11 @@ Friend Class LeaveMaster
             " AND PYear <= " & Year & _
             " AND LeaveID = " & LeaveID & ")"
 
-        rateTbl = objPayrollDBLayer.GetTable(DBTables.GetTable("LeaveRegister"), str)
-
-        Return rateTbl
+        Return objPayrollDBLayer.GetTable(DBTables.GetTable("LeaveRegister"), str)
 
     End Function
 
     Public Function GetDays(ByVal EmpID As Integer, ByVal FromDate As DateTime, ByVal ToDate As DateTime) As DataTable
-        Dim daysTbl As DataTable
-
         Dim str As String
         Dim whereClause As String
 
@@ -65,15 +60,11 @@ Friend Class LeaveMaster
                 " AND CompID = " & UserLoginInfo.CurrentUser.CompanyID & " and " & _
                 " PMonth = " & Month(FromDate) & " and (year (LeaveRegister.FromDate) >= " & Year(FromDate) & " and year(LeaveRegister.ToDate) <= " & Year(ToDate) & ")"
 
-        daysTbl = objPayrollDBLayer.GetTable(DBTables.GetTable("LeaveRegister"), str)
-
-        Return daysTbl
+        Return objPayrollDBLayer.GetTable(DBTables.GetTable("LeaveRegister"), str)
 
     End Function
 
     Public Function GetLeavesUsed(ByVal EmpID As Integer, ByVal LeaveID As Integer, ByVal FromDate As DateTime, ByVal ToDate As DateTime) As DataTable
-        Dim CLTbl As DataTable
-
         Dim str As String
         Dim whereClause As String
 
@@ -86,15 +77,11 @@ Friend Class LeaveMaster
                 " AND CompID = " & UserLoginInfo.CurrentUser.CompanyID & " and FromDate <= " & DateSet.FormatDateNew(ToDate) & _
                 " and PMonth = " & Month(FromDate) & " and (year (LeaveRegister.ToDate) <= " & Year(ToDate) & ")"
 
-        CLTbl = objPayrollDBLayer.GetTable(DBTables.GetTable("LeaveRegister"), str)
-
-        Return CLTbl
+        Return objPayrollDBLayer.GetTable(DBTables.GetTable("LeaveRegister"), str)
 
     End Function
 
     Public Function GetCurrentMonthLeave(ByVal EmpID As Integer, ByVal FromDate As DateTime, ByVal ToDate As DateTime) As DataTable
-        Dim CLTbl As DataTable
-
         Dim str As String
         Dim whereClause As String
 
@@ -107,15 +94,11 @@ Friend Class LeaveMaster
                 " AND CompID = " & UserLoginInfo.CurrentUser.CompanyID & _
                 " and PMonth = " & Month(FromDate) & " and (year (LeaveRegister.ToDate) <= " & Year(ToDate) & ")"
 
-        CLTbl = objPayrollDBLayer.GetTable(DBTables.GetTable("LeaveRegister"), str)
-
-        Return CLTbl
+        Return objPayrollDBLayer.GetTable(DBTables.GetTable("LeaveRegister"), str)
 
     End Function
 
     Public Function GetLeavesForUpdate(ByVal LeaveID As Integer, ByVal FromDate As DateTime, ByVal ToDate As DateTime) As DataTable
-        Dim LeaveTbl As DataTable
-
         Dim str As String
         Dim whereClause As String
 
@@ -124,19 +107,15 @@ Friend Class LeaveMaster
         objPayrollDBLayer.OpenConnection()
 
 
-        str = "SELECT LeaveID, Days as Days From LeaveRegister WHERE FromDate = " & DateSet.FormatDateNew(CType(FromDate, Date)) & "" & _
+        str = "SELECT LeaveID, Days as Days From LeaveRegister WHERE FromDate = " & DateSet.FormatDateNew(FromDate) & "" & _
                 " AND CompID = " & UserLoginInfo.CurrentUser.CompanyID & " and LeaveID <> " & LeaveID & _
-                " and ToDate = " & DateSet.FormatDateNew(CType(ToDate, Date))
+                " and ToDate = " & DateSet.FormatDateNew(ToDate)
 
-        LeaveTbl = objPayrollDBLayer.GetTable(DBTables.GetTable("LeaveRegister"), str)
-
-        Return LeaveTbl
+        Return objPayrollDBLayer.GetTable(DBTables.GetTable("LeaveRegister"), str)
 
     End Function
 
     Public Function GetLeavesOfEmployee(ByVal EmpID As Integer, ByVal ToDate As DateTime) As DataTable
-        Dim LeaveTbl As DataTable
-
         Dim str As String
         Dim whereClause As String
 
@@ -152,9 +131,7 @@ Friend Class LeaveMaster
                 " and PYear <= " & Year(ToDate) & _
                 " group by LeaveRegister.LeaveID"
 
-        LeaveTbl = objPayrollDBLayer.GetTable(DBTables.GetTable("LeaveRegister"), str)
-
-        Return LeaveTbl
+        Return objPayrollDBLayer.GetTable(DBTables.GetTable("LeaveRegister"), str)
 
     End Function
 

@@ -333,11 +333,7 @@ Public Class PaymentHead
 		End If
 	End Sub
 	Public Overrides Function GetXML() As String
-		Dim sXML As String
-
-		sXML = ""
-
-		Return sXML
+		Return ""
 	End Function
 
 	Public Overrides Function LoadXML(ByVal xml As String) As Boolean
@@ -345,10 +341,7 @@ Public Class PaymentHead
 	End Function
 
 	Private Function InternalIsValid() As Boolean
-		Dim bIsValid As Boolean
-		bIsValid = True
-
-		Return bIsValid
+		Return True
 	End Function
 
 #End Region
@@ -387,13 +380,11 @@ Public Class PaymentHeadsView
 	End Function
 
 	Public Overrides Function GetByPrimaryKey(ByVal id As Integer) As IBaseEntity
-		Return CType(MyBase.GetByPrimaryKey(id), IBaseEntity)
+		Return MyBase.GetByPrimaryKey(id)
 	End Function
 
 	Protected Overrides Function GetEntityFromDataRow(ByVal row As DataRow) As IBaseEntity
-		Dim paymentHead As PaymentHead
-		paymentHead = New PaymentHead(Me, row)
-		Return paymentHead
+		Return New PaymentHead(Me, row)
 	End Function
 
 	Protected Overrides Function GetViewQuery() As String
