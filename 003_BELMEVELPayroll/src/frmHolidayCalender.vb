@@ -15,8 +15,8 @@ Public Class frmHolidayCalender
     ''' Source collection for both FindHoliday lookups and the year's holiday marks in SetHolidays.
     ''' </summary>
     Private fAllHolidays As DevExpress.XtraScheduler.Native.HolidayBaseCollection
-    Dim h As ICompanyHoliday                    'object of business layer
-    Dim v As ICompanyHolidayView                'object of business View
+    Dim holidayLayer As ICompanyHoliday         'object of business layer
+    Dim holidayView As ICompanyHolidayView      'object of business View
     Private StartDate As DateTime = Today
     Private Sub frmWeeklyHoliday_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call frmSetup(Me)
@@ -29,10 +29,10 @@ Public Class frmHolidayCalender
         sControl.Views.DayView.CompressWeekend = False
         sControl.Views.MonthView.WeekRowCount = 5
 
-        ' h and v must be created before AddHolidaysToScheduler, which loads the holidays through
-        ' them.
-        h = TBF.CompanyHoliday
-        v = New CompanyHolidayView
+        ' holidayLayer and holidayView must be created before AddHolidaysToScheduler, which loads
+        ' the holidays through them.
+        holidayLayer = TBF.CompanyHoliday
+        holidayView = New CompanyHolidayView
 
         ' Appointments are loaded first; SetHolidays then rebuilds the work-day rules for the
         ' year.
@@ -65,15 +65,15 @@ Public Class frmHolidayCalender
             txtHoliday.Focus()
         Else
             AlterMode()
-            ' Mode and both IDs must be set before h.Load fills v with the description, paid flag
-            ' and day count.
-            v.Mode = "ALTER"
-            v.ID = Holiday.CustomFields("cfID")
-            v.HolidayID = Holiday.CustomFields("cfHolidayID")
-            h.Load(v)
-            txtHoliday.Text = v.Description
-            chkPaidHoliday.Checked = v.IsPaidHoliday
-            txtNoOfDays.Text = v.TotalDays
+            ' Mode and both IDs must be set before holidayLayer.Load fills holidayView with the
+            ' description, paid flag and day count.
+            holidayView.Mode = "ALTER"
+            holidayView.ID = Holiday.CustomFields("cfID")
+            holidayView.HolidayID = Holiday.CustomFields("cfHolidayID")
+            holidayLayer.Load(holidayView)
+            txtHoliday.Text = holidayView.Description
+            chkPaidHoliday.Checked = holidayView.IsPaidHoliday
+            txtNoOfDays.Text = holidayView.TotalDays
             pnlDelete.Visible = True
         End If
     End Sub
@@ -85,13 +85,13 @@ Public Class frmHolidayCalender
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         Try
             If IsDate(sControl.SelectionStart.Date) Then
-                v.Mode = "DELETE"
-                v.ID = sControl.SelectedAppointments.Item(0).CustomFields("cfID")
-                If (v.ID IsNot Nothing) Then
+                holidayView.Mode = "DELETE"
+                holidayView.ID = sControl.SelectedAppointments.Item(0).CustomFields("cfID")
+                If (holidayView.ID IsNot Nothing) Then
                     Dim ans As String
                     ans = DevExpress.XtraEditors.XtraMessageBox.Show("Do you want to delete employee holiday !", "Holiday Form", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                     If ans = Windows.Forms.DialogResult.Yes Then
-                        h.Delete(v)
+                        holidayLayer.Delete(holidayView)
                         ' Appointments and work-day marks are rebuilt so the calendar reflects the
                         ' deletion.
                         ClearScheduler(sControl)
@@ -104,8 +104,8 @@ Public Class frmHolidayCalender
         Catch ex As Exception
         Finally
             ' Errors reported by the view are shown here whether or not the delete went ahead.
-            If (v.ErrorOcurred = True) Then
-                MessageError(v.ErrorDescription)
+            If (holidayView.ErrorOcurred = True) Then
+                MessageError(holidayView.ErrorDescription)
             End If
         End Try
     End Sub
@@ -160,10 +160,10 @@ Public Class frmHolidayCalender
     ''' </summary>
     Private Sub AddHolidaysToScheduler()
         'Checking holiday exist or not
-        h.LoadCollection(v)
+        holidayLayer.LoadCollection(holidayView)
         fAllHolidays = New DevExpress.XtraScheduler.Native.HolidayBaseCollection
         Dim dt As DataTable
-        dt = v.DataSource
+        dt = holidayView.DataSource
         If (dt IsNot Nothing) Then
             Dim sapt As SchedulerStorageAppointments
             sapt = sControl.Storage.Appointments
@@ -174,10 +174,10 @@ Public Class frmHolidayCalender
                 Dim dtHd As DateTime
                 ' Rebuilt from year, month and day to drop any time of day, e.g. 29 July 2009
                 ' 14:30 becomes 29 July 2009 00:00.
-                Dim a As Integer = CDate(dr("HolidayDate")).Month
-                Dim b As Integer = CDate(dr("HolidayDate")).Day
-                Dim c As Integer = CDate(dr("HolidayDate")).Year
-                dtHd = New Date(c, a, b)
+                Dim holidayMonth As Integer = CDate(dr("HolidayDate")).Month
+                Dim holidayDay As Integer = CDate(dr("HolidayDate")).Day
+                Dim holidayYear As Integer = CDate(dr("HolidayDate")).Year
+                dtHd = New Date(holidayYear, holidayMonth, holidayDay)
                 Dim app As Appointment = Holiday.CreateHoliday(dtHd, Description)
                 fAllHolidays.Add(CType(app, Holiday))
                 app.CustomFields("cfID") = dr("ID")
@@ -228,34 +228,34 @@ Public Class frmHolidayCalender
         Else
         End If
         ' Load errors are shown even when no table came back.
-        If (v.ErrorOcurred = True) Then
-            MessageError(v.ErrorDescription)
+        If (holidayView.ErrorOcurred = True) Then
+            MessageError(holidayView.ErrorDescription)
         End If
     End Sub
     ''' <summary>
     ''' Returns True when nothing was saved (empty description, load error or insert error). Inserts
-    ''' only when h.Load leaves v.ID as Nothing.
+    ''' only when holidayLayer.Load leaves holidayView.ID as Nothing.
     ''' </summary>
     Private Function IsUpdatedSucessFully() As Boolean
         If txtHoliday.Text <> "" Then
-            v.MsgHolidayDLT = ""
+            holidayView.MsgHolidayDLT = ""
             'Checking holiday exist or not
-            h.Load(v)
-            If (v.ErrorOcurred = True) Then
+            holidayLayer.Load(holidayView)
+            If (holidayView.ErrorOcurred = True) Then
                 Return True
             Else
-                If (v.ID) Is Nothing Then
-                    v.Mode = "INSERT"
-                    v.IsCompanyHoliday = 1
+                If (holidayView.ID) Is Nothing Then
+                    holidayView.Mode = "INSERT"
+                    holidayView.IsCompanyHoliday = 1
                     ' The holiday date comes from the scheduler selection, not from a text field.
-                    v.HolidayDate = CDate(sControl.SelectionStart)
-                    v.Description = txtHoliday.Text
-                    v.ModifiedDate = Now()
-                    v.IsPaidHoliday = chkPaidHoliday.Checked
-                    v.TotalDays = txtNoOfDays.Text
-                    h.Insert(v)
-                    If (v.ErrorOcurred = True) Then
-                        MessageError(v.ErrorDescription)
+                    holidayView.HolidayDate = CDate(sControl.SelectionStart)
+                    holidayView.Description = txtHoliday.Text
+                    holidayView.ModifiedDate = Now()
+                    holidayView.IsPaidHoliday = chkPaidHoliday.Checked
+                    holidayView.TotalDays = txtNoOfDays.Text
+                    holidayLayer.Insert(holidayView)
+                    If (holidayView.ErrorOcurred = True) Then
+                        MessageError(holidayView.ErrorDescription)
                         Return True
                     Else
                     End If
@@ -277,8 +277,8 @@ Public Class frmHolidayCalender
     ''' saved.
     ''' </summary>
     Private Sub CreateMode()
-        ' A new holiday: the ID of the one shown or saved before does not stay in v.
-        v.ID = Nothing
+        ' A new holiday: the ID of the one shown or saved before does not stay in holidayView.
+        holidayView.ID = Nothing
         ' The number of days (read-only) is that of the one date selected.
         txtNoOfDays.Text = "1"
         chkPaidHoliday.Enabled = True
