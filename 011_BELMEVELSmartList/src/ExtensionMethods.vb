@@ -8,13 +8,12 @@ Module ExtensionMethods
 	<System.Runtime.CompilerServices.Extension()> _
 	Friend Function GetName(ByVal isl As BELMEVEL.Reports.ISmartListReport) As String
 		Dim value As String
-		Dim report = isl
 		' An extension method can be called on Nothing, so a missing report yields an empty name
 		' instead of an exception.
-		If report Is Nothing Then
+		If isl Is Nothing Then
 			value = ""
 		Else
-			value = report.SmartListName
+			value = isl.SmartListName
 		End If
 		Return value
 	End Function
@@ -26,8 +25,7 @@ Module ExtensionMethods
 	Friend Function GetReportAddInAttribute(ByVal isl As BELMEVEL.Reports.ISmartListReport) As ReportAddInAttribute
 		' GetType reads the concrete runtime class, not the interface; unlike GetName, a Nothing
 		' report throws here.
-		Dim report As SmartListReportAddInAttribute = BELMEVEL.Reports.ReportFactory.GetAddInAttribute(isl.GetType).SmartList
-		Return report
+		Return BELMEVEL.Reports.ReportFactory.GetAddInAttribute(isl.GetType).SmartList
 	End Function
 
 	''' <summary>
@@ -37,8 +35,7 @@ Module ExtensionMethods
 	Friend Function GetReportAddInAttribute(ByVal isl As BELMEVEL.Reports.IPivotReport) As ReportAddInAttribute
 		' The overload is picked by the argument's declared type, so an IPivotReport reference
 		' always reads the Pivot part.
-		Dim report As PivotReportAddInAttribute = BELMEVEL.Reports.ReportFactory.GetAddInAttribute(isl.GetType).Pivot
-		Return report
+		Return BELMEVEL.Reports.ReportFactory.GetAddInAttribute(isl.GetType).Pivot
 	End Function
 
 	''' <summary>
@@ -46,8 +43,7 @@ Module ExtensionMethods
 	''' </summary>
 	<System.Runtime.CompilerServices.Extension()> _
 	Friend Function GetReportAddInAttribute(ByVal isl As BELMEVEL.Reports.ISmartReport) As ReportAddInAttribute
-		Dim report As SmartReportAddInAttribute = BELMEVEL.Reports.ReportFactory.GetAddInAttribute(isl.GetType).Smart
-		Return report
+		Return BELMEVEL.Reports.ReportFactory.GetAddInAttribute(isl.GetType).Smart
 	End Function
 
 #End Region

@@ -29,19 +29,19 @@ Imports System.IO
 	End Sub
 	Public Sub New(ByVal smartList As ISmartListReport)
 		MyClass.New()
-		SLI = CType(smartList, ISmartListReport)
+		SLI = smartList
 	End Sub
 	Public Sub New(ByVal smartList As ISmartListReport, ByVal view As String)
 		MyClass.New()
-		SLI = CType(smartList, ISmartListReport)
+		SLI = smartList
 	End Sub
 #End Region
 
 #Region " Private Methods "
-	Private v As SmartListViews
+	Private viewKind As SmartListViews
 	Private Sub Customize(ByVal smartList As ISmartListReport, Optional ByVal view As String = "(Default)")
 		If Not SLI Is Nothing Then
-			v = SLI.getView(view)
+			viewKind = SLI.getView(view)
 		End If
 	End Sub
 	Private Sub ShowGroupFooter()

@@ -12,7 +12,7 @@ Public Class frmTemplateName
     Public GridView As DevExpress.XtraGrid.Views.Base.BaseView
     Public PivotGrid As DevExpress.XtraPivotGrid.PivotGridControl
     Public TemplateName As String
-    Dim v As SmartListViews
+    Dim viewKind As SmartListViews
     Private Sub frmTemplateName_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Activate()
         Me.TextEdit1.Focus()
@@ -24,8 +24,8 @@ Public Class frmTemplateName
 
     Private Sub TextEdit1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles TextEdit1.Validating
         ' The test is exact and case-sensitive under the default binary compare. Only "Default" is
-        ' refused, and only while v equals SmartListViews.Default.
-        If v = SmartListViews.Default And TextEdit1.EditValue = "Default" Then
+        ' refused, and only while viewKind equals SmartListViews.Default.
+        If viewKind = SmartListViews.Default And TextEdit1.EditValue = "Default" Then
             WarningBox("[Default] is a reserved name. You cannot use it as the name for a new template")
             e.Cancel = True
         End If
@@ -45,13 +45,13 @@ Public Class frmTemplateName
             Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.TemplateName = Me.TextEdit1.EditValue.ToString
             If Me.GridView IsNot Nothing Then
-                v = SmartListViews.Grid
+                viewKind = SmartListViews.Grid
                 SharedSmartListFunctions.BaseView = Me.GridView
                 SharedSmartListFunctions.PivotGrid = PivotGrid
                 SharedSmartListFunctions.SaveLayout(True, Me.UniqueIdentifier, Me.TemplateName)
                 Return True
             Else
-                v = SmartListViews.Chart
+                viewKind = SmartListViews.Chart
                 SharedSmartListFunctions.PivotGrid = Me.PivotGrid
                 SharedSmartListFunctions.SaveLayout(True, Me.UniqueIdentifier, Me.TemplateName)
                 Return True

@@ -79,7 +79,7 @@ Public Class frmView
 
         Dim dataList As DataSet
         Dim dt As DataTable
-        Dim rt As String
+        Dim reportTitle As String
         Dim table As DataTable
         Dim company As String
 
@@ -88,15 +88,15 @@ Public Class frmView
         ' Only the first table is read, and this fails if the data set holds no table.
         table = dataList.Tables(0)
         For Each row As DataRow In table.Rows
-            rt = ""
+            reportTitle = ""
             company = ""
             For Each column As DataColumn In table.Columns
                 ' Names are matched after FormatColumnName, so "Report Title" also counts as
                 ' REPORT_TITLE. If a row has both columns, the later column in table order sets
                 ' the node, and at most one node is added per row.
                 If FormatColumnName(column.ColumnName) = "REPORT_TITLE" Then
-                    rt = row(column.ColumnName).ToString
-                    node = New Syncfusion.Windows.Forms.Tools.TreeNodeAdv(rt)
+                    reportTitle = row(column.ColumnName).ToString
+                    node = New Syncfusion.Windows.Forms.Tools.TreeNodeAdv(reportTitle)
                 ElseIf FormatColumnName(column.ColumnName) = "COMPANY" Then
                     company = row(column.ColumnName).ToString
                     node = New Syncfusion.Windows.Forms.Tools.TreeNodeAdv(company)
