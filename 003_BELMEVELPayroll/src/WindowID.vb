@@ -1,5 +1,5 @@
 ''' <summary>Window IDs of the payroll master screens, named like those of their siblings ("FRMLEAVE").</summary>
 Public Module WindowID
     Public Const Designation As String = "FRMDESIGNATIONMASTER"
-    Public Const EmplyeeLoan As String = "FRMEMPLOAN"
+    Public Const EmployeeLoan As String = "FRMEMPLOAN"
 End Module

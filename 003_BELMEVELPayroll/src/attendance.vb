@@ -28,7 +28,7 @@ Public Class Attendance
 
 #End Region
 
-#Region " Private Functinos "
+#Region " Private Functions "
 
     ''' <summary>
     ''' Time entries of daily attendance records. The WHERE ends with the name of the dataset's

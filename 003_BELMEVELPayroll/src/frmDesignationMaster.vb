@@ -162,14 +162,12 @@ Friend Class frmDesignationMaster
     ''' reattaches them as the last step.
     ''' </summary>
     Private Sub EmptyFill()
-        Dim objPrduct As IDesignation
         Try
             Me.UnWireEvents()
             Me.SetFormId()
             Call FillCombo()
 
-            objPrduct = Me.GetBizFactory.GetDesignation(TPId.IDnone)
-            desg = objPrduct
+            desg = Me.GetBizFactory.GetDesignation(TPId.IDnone)
             Me.Text = "Designation Master"
             Me.TxtName.Text = ""
 

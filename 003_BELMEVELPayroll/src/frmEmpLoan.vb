@@ -11,7 +11,7 @@ Friend Class frmEmpLoan
     Private view As IEmployeeLoanView
 
     Public Function GetWindowID() As String Implements BELMEVEL.IWindowID.GetWindowID
-        Return Payroll.WindowID.EmplyeeLoan
+        Return Payroll.WindowID.EmployeeLoan
     End Function
 
     Public Sub CancelEntry() Implements BELMEVEL.IDataEntry.CancelEntry

@@ -129,7 +129,7 @@ Public Class frmPayrollGalleryNew
             Case "FRMLEAVE" : Return New frmLeave
             Case "FRMLOANMASTER" : Return New frmLoanMaster
             Case "FRMLOCATIONMASTER" : Return New frmLocationMaster
-            Case Payroll.WindowID.EmplyeeLoan : Return New frmEmpLoan
+            Case Payroll.WindowID.EmployeeLoan : Return New frmEmpLoan
             Case BELMEVEL.WID.Payroll.Masters.WeeklyOff : Return New frmWeeklyOff
             Case BELMEVEL.WID.Payroll.Masters.HolidayMaster : Return New frmHolidayCalender
             Case BELMEVEL.WID.Payroll.Others.MonthlyAttendance : Return New frmMonthlyAttendanceNew
