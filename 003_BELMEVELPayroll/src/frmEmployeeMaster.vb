@@ -279,8 +279,8 @@ Partial Friend Class frmEmployeeMaster : Inherits MasterBaseNew : Implements IDa
     ''' False when the value may stay.
     ''' </summary>
     Private Function ValidateClassGrid(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer) As Boolean
-        Dim tmpVal1 As Object
-        Dim tmpVal2 As Object
+        Dim rowApplyFrom As Object
+        Dim previousApplyFrom As Object
 
         Select Case colIndex
 
@@ -289,10 +289,10 @@ Partial Friend Class frmEmployeeMaster : Inherits MasterBaseNew : Implements IDa
                 ' date-order check.
                 If rowIndex <> 1 Then
                     'Check duplication of class with the previous row
-                    Dim E1(classGrid.Grid.ColCount - 1) As Object
-                    Dim E2(classGrid.Grid.ColCount - 1) As Object
-                    classGrid.Grid.GetRowItems(rowIndex - 1, E1)
-                    classGrid.Grid.GetRowItems(rowIndex, E2)
+                    Dim previousRowItems(classGrid.Grid.ColCount - 1) As Object
+                    Dim rowItems(classGrid.Grid.ColCount - 1) As Object
+                    classGrid.Grid.GetRowItems(rowIndex - 1, previousRowItems)
+                    classGrid.Grid.GetRowItems(rowIndex, rowItems)
 
                     ' Only the row directly above is compared. The same class may appear again
                     ' further down as long as it is not consecutive.
@@ -303,13 +303,13 @@ Partial Friend Class frmEmployeeMaster : Inherits MasterBaseNew : Implements IDa
                     End If
 
                     'Check date sequence
-                    tmpVal1 = classGrid.Grid(rowIndex, EmployeeClassDetailsField.ApplyFrom.ToString).Value
+                    rowApplyFrom = classGrid.Grid(rowIndex, EmployeeClassDetailsField.ApplyFrom.ToString).Value
 
-                    tmpVal2 = classGrid.Grid(rowIndex - 1, EmployeeClassDetailsField.ApplyFrom.ToString).Value
+                    previousApplyFrom = classGrid.Grid(rowIndex - 1, EmployeeClassDetailsField.ApplyFrom.ToString).Value
 
                     ' Apply-from dates must strictly increase down the grid. An equal date is
                     ' rejected too: row 2 dated 1 April after row 1 dated 1 April fails.
-                    If CDate(tmpVal1) <= CDate(tmpVal2) Then
+                    If CDate(rowApplyFrom) <= CDate(previousApplyFrom) Then
                         MessageBox.Show(ResString.GetString("DateSeq") & vbCr & "Row No. " & classGrid.Grid.Row & " must be greater than its previous row No.", "Problem", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         classGrid.Grid.CancelEdit()
                         Return True
@@ -320,11 +320,11 @@ Partial Friend Class frmEmployeeMaster : Inherits MasterBaseNew : Implements IDa
                 ' The same strictly-increasing date rule applies when the date cell itself is
                 ' edited.
                 If rowIndex <> 1 Then
-                    tmpVal1 = classGrid.Grid(rowIndex, EmployeeClassDetailsField.ApplyFrom.ToString).Value
+                    rowApplyFrom = classGrid.Grid(rowIndex, EmployeeClassDetailsField.ApplyFrom.ToString).Value
 
-                    tmpVal2 = classGrid.Grid(rowIndex - 1, EmployeeClassDetailsField.ApplyFrom.ToString).Value
+                    previousApplyFrom = classGrid.Grid(rowIndex - 1, EmployeeClassDetailsField.ApplyFrom.ToString).Value
 
-                    If (CDate(tmpVal1) <= CDate(tmpVal2)) Then
+                    If (CDate(rowApplyFrom) <= CDate(previousApplyFrom)) Then
                         MessageBox.Show(ResString.GetString("DateSeq") & vbCr & "Row No. " & classGrid.Grid.Row & " must be greater than its previous row No.", "Problem", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         classGrid.Grid.CancelEdit()
                         Return True
