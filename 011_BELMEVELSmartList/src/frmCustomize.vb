@@ -16,7 +16,7 @@ Partial Public Class frmCustomize
     Private DictNodes As Dictionary(Of String, Xml.XmlNode)
     Private HtLabelType As Hashtable
     Dim dtATT As DataTable
-    Dim sValues, sRateOfMRP, sStr, sBlankValues, sHeaders As String
+    Dim sValues, sRateOfMRP, sViewQuery, sBlankValues, sHeaders As String
     Dim DataBaseFilled As Boolean = False
     Public Sub New(Optional ByVal IsFirstTimeOpened As Boolean = True)
         InitializeComponent()
@@ -26,7 +26,7 @@ Partial Public Class frmCustomize
         If DisplayOptions Is Nothing Then FillDisplayOptions()
         grd.Enabled = True
         sBlankValues = ""
-        sStr = ""
+        sViewQuery = ""
 
         ' Formats are loaded first, so the handler call below reads a populated list.
         FillLabelFormats()
@@ -131,7 +131,7 @@ Partial Public Class frmCustomize
     Private Sub numUpDownFixedQty_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numUpDownFixedQty.ValueChanged
         grd.BeginUpdate()
         If chkAutogenerateBarcode.Checked Then
-            ' Passing False keeps sStr when it is already set.
+            ' Passing False keeps sViewQuery when it is already set.
             SetDatabaseForByPartNumberWithBatchesWithAutoGenerateBarcode(False)
         Else
             SetDatabaseForByPartNumberWithBatches(False)
@@ -157,9 +157,9 @@ Partial Public Class frmCustomize
 
     Private Sub cmbLabelType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbLabelType.SelectedIndexChanged
         sBlankValues = ""
-        sStr = ""
+        sViewQuery = ""
 
-        ' Unchecking raises CheckedChanged when the box was ticked. sStr is cleared first so that
+        ' Unchecking raises CheckedChanged when the box was ticked. sViewQuery is cleared first so that
         ' reload rebuilds it.
         chkAutogenerateBarcode.Checked = False
 
@@ -171,7 +171,7 @@ Partial Public Class frmCustomize
 
     Private Sub chkAutogenerateBarcode_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAutogenerateBarcode.CheckedChanged
         sBlankValues = ""
-        sStr = ""
+        sViewQuery = ""
         ' Form layout is deferred while the grid columns are rebuilt.
         Me.SuspendLayout()
         GetData()
@@ -228,7 +228,7 @@ Partial Public Class frmCustomize
     Private Sub BindData()
         DestroyDataView(GridView1)
         DestroyDataControl(grd)
-        BuildView(DsBarcode.View1, sStr)
+        BuildView(DsBarcode.View1, sViewQuery)
         Dim sStoreProcedure As String = "dbo.Smart_List_Barcode_GetItems"
         GetStoredProcedure(DsBarcode.Tables("View1"), "View1", sStoreProcedure)
         grd.DataSource = DsBarcode.View1
@@ -270,7 +270,7 @@ Partial Public Class frmCustomize
             sValues = "NULL[IsSelected], NULL[" & colSourceCode & "], NULL[" & colNoOfLabels & "], NULL[" & colLabels & "]"
             sHeaders = sValues
 
-            sStr = "SELECT [IsSelected], [" & colSourceCode & "], [" & colNoOfLabels & "], [" & colLabels & "] " & sHeaders
+            sViewQuery = "SELECT [IsSelected], [" & colSourceCode & "], [" & colNoOfLabels & "], [" & colLabels & "] " & sHeaders
 
             ' DisplayOptions must already be set here, because this builder never calls
             ' FillDisplayOptions. Empty entries are skipped, so "Code;;Name;" gives two columns.
@@ -285,7 +285,7 @@ Partial Public Class frmCustomize
             Next
             sValues += sHeaders
 
-            sStr += ", [" & colLabels & "] "
+            sViewQuery += ", [" & colLabels & "] "
 
             ' WHERE 1=2 returns no rows, so this query only defines the columns of View1 and
             ' View2.
@@ -317,10 +317,10 @@ Partial Public Class frmCustomize
             sValues = "NULL[IsSelected], NULL[" & colSourceCode & "], NULL[" & colNoOfLabels & "], NULL[" & colLabels & "]"
             sHeaders = sValues
 
-            ' sStr is built only when empty. Load, a label type change and an autogenerate toggle
+            ' sViewQuery is built only when empty. Load, a label type change and an autogenerate toggle
             ' reset it to "" so the select list is rebuilt for the current layout.
-            If sStr = "" Then
-                sStr = "SELECT [IsSelected], [" & colSourceCode & "],[" & colNoOfLabels & "] , [" & colLabels & "] " & sValues
+            If sViewQuery = "" Then
+                sViewQuery = "SELECT [IsSelected], [" & colSourceCode & "],[" & colNoOfLabels & "] , [" & colLabels & "] " & sValues
             End If
 
             For Each sFields As String In DisplayOptions.DisplayFields.Split(";")
@@ -496,8 +496,8 @@ Partial Public Class frmCustomize
             sValues = "NULL[IsSelected], NULL[" & colSourceCode & "], NULL[" & colNoOfLabels & "], NULL[" & colLabels & "]"
             sHeaders = sValues
 
-            If sStr = "" Then
-                sStr = "SELECT [IsSelected], [" & colSourceCode & "],[" & colNoOfLabels & "] , [" & colLabels & "] " & sValues
+            If sViewQuery = "" Then
+                sViewQuery = "SELECT [IsSelected], [" & colSourceCode & "],[" & colNoOfLabels & "] , [" & colLabels & "] " & sValues
             End If
 
             If DisplayOptions Is Nothing Then FillDisplayOptions()
