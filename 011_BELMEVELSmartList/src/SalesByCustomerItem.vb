@@ -95,10 +95,10 @@ Public Class SalesByCustomerItem
         PivotGridControl.Fields("Amount").Area = DevExpress.XtraPivotGrid.PivotArea.DataArea
         PivotGridControl.Fields("Amount").AreaIndex = 0
 
-        Dim castedTotalFields As DevExpress.XtraPivotGrid.PivotGridField
+        Dim ledgerNameField As DevExpress.XtraPivotGrid.PivotGridField
         ' Collapsing Ledger_Name shows one total per customer at first.
-        castedTotalFields = PivotGridControl.Fields("Ledger_Name")
-        If castedTotalFields IsNot Nothing Then castedTotalFields.CollapseAll()
+        ledgerNameField = PivotGridControl.Fields("Ledger_Name")
+        If ledgerNameField IsNot Nothing Then ledgerNameField.CollapseAll()
 
     End Sub
 

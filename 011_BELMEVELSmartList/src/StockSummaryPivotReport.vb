@@ -62,8 +62,8 @@ Public Class StockSummaryPivotReport
 
     Public Sub LayoutData(ByVal control As Object, ByVal view As String) Implements BELMEVEL.Reports.IPivotReport.LayoutData
         Dim gridControl As DevExpress.XtraPivotGrid.PivotGridControl
-        Dim totalFields As DevExpress.XtraPivotGrid.PivotGridField
-        Dim totalFields1 As DevExpress.XtraPivotGrid.PivotGridField
+        Dim collapsedField As DevExpress.XtraPivotGrid.PivotGridField
+        Dim ledgerNameField As DevExpress.XtraPivotGrid.PivotGridField
 
         gridControl = DirectCast(control, DevExpress.XtraPivotGrid.PivotGridControl)
         ' view is passed on, but GetData does not read it.
@@ -91,16 +91,16 @@ Public Class StockSummaryPivotReport
 
         ' Voucher_Type starts collapsed, so the columns first show one total per voucher type
         ' with dates hidden.
-        totalFields = gridControl.Fields("Voucher_Type")
-        If totalFields IsNot Nothing Then totalFields.CollapseAll()
+        collapsedField = gridControl.Fields("Voucher_Type")
+        If collapsedField IsNot Nothing Then collapsedField.CollapseAll()
 
         ' Stock_Item_Name and Ledger_Name also start collapsed, so the rows first show one
         ' line per item.
-        totalFields = gridControl.Fields("Stock_Item_Name")
-        If totalFields IsNot Nothing Then totalFields.CollapseAll()
+        collapsedField = gridControl.Fields("Stock_Item_Name")
+        If collapsedField IsNot Nothing Then collapsedField.CollapseAll()
 
-        totalFields1 = gridControl.Fields("Ledger_Name")
-        If totalFields1 IsNot Nothing Then totalFields1.CollapseAll()
+        ledgerNameField = gridControl.Fields("Ledger_Name")
+        If ledgerNameField IsNot Nothing Then ledgerNameField.CollapseAll()
 
     End Sub
 

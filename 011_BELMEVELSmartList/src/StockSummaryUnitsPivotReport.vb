@@ -73,8 +73,8 @@ Public Class StockSummaryUnitsPivotReport
 
     Public Sub LayoutData(ByVal control As Object, ByVal view As String) Implements BELMEVEL.Reports.IPivotReport.LayoutData
         Dim gridControl As DevExpress.XtraPivotGrid.PivotGridControl
-        Dim totalFields As DevExpress.XtraPivotGrid.PivotGridField
-        Dim totalFields1 As DevExpress.XtraPivotGrid.PivotGridField
+        Dim collapsedField As DevExpress.XtraPivotGrid.PivotGridField
+        Dim ledgerNameField As DevExpress.XtraPivotGrid.PivotGridField
 
         gridControl = DirectCast(control, DevExpress.XtraPivotGrid.PivotGridControl)
         gridControl.DataSource = GetData(view)
@@ -101,14 +101,14 @@ Public Class StockSummaryUnitsPivotReport
 
         ' Voucher_Type, Stock_Item_Name and Ledger_Name start collapsed, so the grid opens on
         ' item totals per voucher type.
-        totalFields = gridControl.Fields("Voucher_Type")
-        If totalFields IsNot Nothing Then totalFields.CollapseAll()
+        collapsedField = gridControl.Fields("Voucher_Type")
+        If collapsedField IsNot Nothing Then collapsedField.CollapseAll()
 
-        totalFields = gridControl.Fields("Stock_Item_Name")
-        If totalFields IsNot Nothing Then totalFields.CollapseAll()
+        collapsedField = gridControl.Fields("Stock_Item_Name")
+        If collapsedField IsNot Nothing Then collapsedField.CollapseAll()
 
-        totalFields1 = gridControl.Fields("Ledger_Name")
-        If totalFields1 IsNot Nothing Then totalFields1.CollapseAll()
+        ledgerNameField = gridControl.Fields("Ledger_Name")
+        If ledgerNameField IsNot Nothing Then ledgerNameField.CollapseAll()
 
     End Sub
 
