@@ -341,7 +341,7 @@ Friend Class frmEmpLoan
     ''' </summary>
     Private Sub CmbEmp_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles CmbEmp.Validating
         Dim strMsg As String
-        Dim objNew As IEmployeeView
+        Dim employeeView As IEmployeeView
         Dim dt As DataTable
         If Me.CmbEmp.SelectedValue Is Nothing Then
             If Me.CmbEmp.Text.Length <= 0 Then
@@ -351,8 +351,8 @@ Friend Class frmEmpLoan
                 Me.errPayroll.SetError(Me.CmbEmp, strMsg)
                 e.Cancel = True
             Else
-                objNew = Me.GetBizFactory.GetEmployeeView
-                dt = objNew.FillEmployee_All(Me.CmbEmp.Text)
+                employeeView = Me.GetBizFactory.GetEmployeeView
+                dt = employeeView.FillEmployee_All(Me.CmbEmp.Text)
                 If dt.Rows.Count > 1 Then
                     Me.FillEmployees(False)
                 ElseIf dt.Rows.Count = 1 Then
@@ -378,7 +378,7 @@ Friend Class frmEmpLoan
     ''' </summary>
     Private Sub CmbLoan_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles CmbLoan.Validating
         Dim strMsg As String
-        Dim objNew As ITypeView
+        Dim loanTypeView As ITypeView
         Dim dt As DataTable
         If Me.CmbLoan.SelectedValue Is Nothing Then
             If Me.CmbLoan.Text.Length <= 0 Then
@@ -388,8 +388,8 @@ Friend Class frmEmpLoan
                 Me.errPayroll.SetError(Me.CmbLoan, strMsg)
                 e.Cancel = True
             Else
-                objNew = Me.GetBizFactory.GetTypeView
-                dt = objNew.FillLoanType(Me.CmbLoan.Text)
+                loanTypeView = Me.GetBizFactory.GetTypeView
+                dt = loanTypeView.FillLoanType(Me.CmbLoan.Text)
                 If dt.Rows.Count > 1 Then
                     ' Several matches reload the loan list by the current loan's Pk. The list is
                     ' not narrowed to the typed text.
