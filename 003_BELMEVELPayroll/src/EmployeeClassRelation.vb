@@ -128,7 +128,7 @@ Partial Public Class EmployeeClassRelation
             If PayrollDetailsView Is Nothing OrElse PayrollDetailsView.Count = 0 Then
                 iPayGradeID = m_applicationConfig.ClassOfPayRollView.Item(0).ID
             Else
-                iPayGradeID = CType(PayrollDetailsView.Item(PayrollDetailsView.Count - 1), PayrollDetail).ClassOfPayrollID
+                iPayGradeID = PayrollDetailsView.Item(PayrollDetailsView.Count - 1).ClassOfPayrollID
             End If
 
             Dim ClassDetail As PayGrade = New PayGrade(iPayGradeID)
