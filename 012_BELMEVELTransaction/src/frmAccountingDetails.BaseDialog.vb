@@ -294,7 +294,7 @@ Partial Friend Class frmAccountingDetails
             e.Cancel = False
             ' While the caller is updating, the close is always cancelled.
             If mParameters._Caller.isUpdating = True Then
-                e.Cancel = True 'Fix Issue 16454
+                e.Cancel = True
             End If
         End If
     End Sub

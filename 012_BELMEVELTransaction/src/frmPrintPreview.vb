@@ -11,8 +11,8 @@ Imports DevExpress.XtraEditors
 
 #Region "Remarks"
 
-'***********************Update CodeDate****Ticket No.*************Remarks************
-'Mar 15,2006 -    Modifications     [2]    Hide the Toolbar upon opening this form
+'***********************Update CodeDate*************Remarks************
+'Mar 15,2006 -    Modifications     Hide the Toolbar upon opening this form
 '************************************************************************************
 
 #End Region
