@@ -108,7 +108,6 @@ Partial Public Class frmStkItem
             ' selected row. If it is moved earlier, it always takes the disabled branch.
             setStateOfExciseDetails()
 
-            '25/10/2007 to fix bug #4596
             cboUnitForPrinting.Properties.Sorted = True
 
 			' Sorting is switched on just above, before the items are added, so the list comes out
@@ -398,7 +397,6 @@ Partial Public Class frmStkItem
     ''' press and not just on text edits.
     ''' </summary>
     Private Sub cmbUnder_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cmbUnder.KeyDown
-        '06-11-07 to fix the bug #7130
         UtilityMember.ComboBoxSelectionChanged(Me.cmbUnder.Text, 0, Me.cmbUnder)
     End Sub
 
@@ -410,7 +408,6 @@ Partial Public Class frmStkItem
     ''' Same per-keystroke selection sync as the group combo, applied to the category combo.
     ''' </summary>
     Private Sub cmbCategory_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cmbCategory.KeyDown
-        '06-11-07 to fix the bug #7130
         UtilityMember.ComboBoxSelectionChanged(Me.cmbCategory.Text, 0, Me.cmbCategory)
     End Sub
 
@@ -422,7 +419,6 @@ Partial Public Class frmStkItem
     ''' Same per-keystroke selection sync, applied to the base unit combo.
     ''' </summary>
     Private Sub cmbUnits_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cmbUnits.KeyDown
-        '06/11/2007 to fix the bug #7130
         UtilityMember.ComboBoxSelectionChanged(Me.cmbUnits.Text, 0, Me.cmbUnits)
 
     End Sub
@@ -435,7 +431,6 @@ Partial Public Class frmStkItem
     ''' Same per-keystroke selection sync, applied to the alternate unit combo.
     ''' </summary>
     Private Sub cmbAltUnit_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cmbAltUnit.KeyDown
-        '06/11/2007 to fix the bug #7130
         UtilityMember.ComboBoxSelectionChanged(Me.cmbAltUnit.Text, 0, Me.cmbAltUnit)
 
     End Sub
