@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Table and column names of budgets, budget periods and cost-centre classes, as their views and
-''' entities (Budget.2.vb) name them.
+''' entities (Budget.ViewsAndCostCentreClasses.vb) name them.
 ''' </summary>
 Public Module BudgetConstants
     Public Const TABLE_BUDGET As String = "Budget"
