@@ -22,7 +22,7 @@ Public Class frmRecallObject
 
     Private Sub DeleteRow()
         Dim drData As System.Data.DataRow
-        Dim Updationology As TranWiseUpdation
+        Dim holdUpdation As TranWiseUpdation
 
         drData = Me.GetDataRow()
 
@@ -35,12 +35,12 @@ Public Class frmRecallObject
         ' Only a Yes answer deletes; any other result leaves the hold in place.
         If ShowMessage("Are You Surely Want to Delete ").Equals(Windows.Forms.DialogResult.Yes) Then
             'Delete row from table
-            Updationology = New TranWiseUpdation
+            holdUpdation = New TranWiseUpdation
 
             'remove data from hold table
-            Dim temp(0) As IDbDataParameter
-            temp(0) = New System.Data.OleDb.OleDbParameter("@HoldDetailsID", drData.Item("HoldDetailsID"))
-            Updationology.UpdateTransaction("spDelSelectedHold", temp)
+            Dim deleteParams(0) As IDbDataParameter
+            deleteParams(0) = New System.Data.OleDb.OleDbParameter("@HoldDetailsID", drData.Item("HoldDetailsID"))
+            holdUpdation.UpdateTransaction("spDelSelectedHold", deleteParams)
             ' The grid is refilled from the database so the deleted hold drops out of the
             ' list.
             dtHold.AcceptChanges()
