@@ -769,11 +769,11 @@ Partial Public Class frmStockJournal
                     Amt = .Item(DROW, STK_JRNL.Amount).Text
 
                     ' The quantity is written back only when it is non-zero and the rate is
-                    ' positive. aransa is set before that write and cleared after the rate step
+                    ' positive. mWritingQuantity is set before that write and cleared after the rate step
                     ' below.
                     If Qty <> 0 AndAlso Rate > 0 Then
-                        aransa = True
-                        .Item(DROW, STK_JRNL.Quantity).Text = CStr(Qty.ToString)
+                        mWritingQuantity = True
+                        .Item(DROW, STK_JRNL.Quantity).Text = Qty.ToString
                     End If
 
                     If Me.ActiveGrid = Me.grd1.Name Then
@@ -792,7 +792,7 @@ Partial Public Class frmStockJournal
                         End If
 
                     End If
-                    aransa = False
+                    mWritingQuantity = False
                 End With
 
             Else
@@ -1530,7 +1530,7 @@ Partial Public Class frmStockJournal
     Private Const VoucherTypeStockJournal As String = "Stock Journal"
 
     ''' <summary>Set while the quantity is written back from the rate, so the cell handlers do not recompute.</summary>
-    Private aransa As Boolean
+    Private mWritingQuantity As Boolean
     Private mNewBatchID As Integer
     ''' <summary>The date a new voucher takes (Nothing: today).</summary>
     Private mVoucherDate As Date
