@@ -34,8 +34,7 @@ Imports BELMEVEL
     Public Overrides Function GetXML() As String
         ' Value goes in as element text unchanged. A Nothing Value gives an empty element, e.g.
         ' <City></City>.
-        Dim sRetValue As String = "<" & sTagName & ">" & Value & "</" & sTagName & ">"
-        Return sRetValue
+        Return "<" & sTagName & ">" & Value & "</" & sTagName & ">"
     End Function
 
     Public Overrides Function LoadXML(ByVal nav As System.Xml.XPath.XPathNavigator, _

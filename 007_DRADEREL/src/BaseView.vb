@@ -220,8 +220,7 @@
         ' "DRADEREL.Std.CustomerEntity". That type needs a constructor taking (view, row).
         ' Type.GetType with a bare name searches only the executing assembly and mscorlib.
         ' When the type is not found, Nothing reaches CreateInstance, which throws.
-        Dim ice As IBaseEntity = CType(Activator.CreateInstance(Type.GetType("DRADEREL." & CompanyAccount.CurrentCompany.BusinessLayerName & "." & Me.TableName & "Entity"), New Object() {Me, dr}), BaseEntity)
-        Return ice
+        Return CType(Activator.CreateInstance(Type.GetType("DRADEREL." & CompanyAccount.CurrentCompany.BusinessLayerName & "." & Me.TableName & "Entity"), New Object() {Me, dr}), BaseEntity)
     End Function
 
     Protected Friend Sub AcceptChanges() Implements IBaseView.AcceptChanges
