@@ -433,9 +433,7 @@ Public Class frmCommissionJournal
         ' selection. It is passed through unchanged.
         Dim AgentID As Integer = cboAgentName.SelectedValue
         Dim CommissionSalesVoucherType As Integer = 110
-        Dim dt As DataTable = BL.DBTransactions.GetCommissionSalesVouchers(AgentID, CommissionSalesVoucherType)
-
-        Return dt
+        Return BL.DBTransactions.GetCommissionSalesVouchers(AgentID, CommissionSalesVoucherType)
     End Function
 #End Region
 

@@ -201,8 +201,7 @@ Public Class frmExciseManufacturingDetailsForPurchase
                DataTable
         If Me.mParamExciseDetails Is Nothing Then Exit Function
         If Me.mParamExciseDetails.mTransaction Is Nothing Then Exit Function
-        Dim ExciseDetailsforStockItemDatatable As DataTable = Me.mParamExciseDetails.mTransaction.GetExciseDetailsforStockItemDatatable()
-        Return ExciseDetailsforStockItemDatatable
+        Return Me.mParamExciseDetails.mTransaction.GetExciseDetailsforStockItemDatatable()
     End Function
 
 

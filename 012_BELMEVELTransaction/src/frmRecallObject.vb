@@ -76,8 +76,7 @@ Public Class frmRecallObject
             "And L.VoucherTypeId Is Null WHERE v.VoucherTypeID =" & mParam.VoucherTypeID & " order by TrackingNo desc"
 
         Dim dl As New DAExtractNonVoucherData
-        Dim dt As DataTable = dl.GetDataForGrid(strSQL)
-        Return dt
+        Return dl.GetDataForGrid(strSQL)
     End Function
 
     Private Sub GridLoad()
