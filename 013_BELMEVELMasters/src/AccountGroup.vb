@@ -495,7 +495,7 @@ End Interface
             ' The base view is refreshed only after InternalSave returns True.
             If InternalSave() Then
 
-                m_view.UpdateBaseView(CType(Me, IBaseEntity))
+                m_view.UpdateBaseView(Me)
             End If
 
         Catch ex As Exception

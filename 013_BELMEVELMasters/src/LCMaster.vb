@@ -488,7 +488,7 @@ Public Class LCMasterView
     ''' until something changes the flag. Entities from GetNewEntity do not come through here.
     ''' </summary>
     Protected Overrides Function GetEntityFromDataRow(ByVal row As DataRow) As IBaseEntity
-        Dim lcm As LCMaster = New LCMaster(CType(Me, LCMasterView), row)
+        Dim lcm As LCMaster = New LCMaster(Me, row)
         lcm.Valid = True
         Return lcm
     End Function
@@ -946,8 +946,7 @@ Public Class LCMaterialReceivingDetailsView
 #Region " Private Methods "
 
     Protected Overrides Function GetEntityFromDataRow(ByVal row As DataRow) As IBaseEntity
-        Dim lc As LCMaterialReceivingDetails = New LCMaterialReceivingDetails(Me, row)
-        Return lc
+        Return New LCMaterialReceivingDetails(Me, row)
     End Function
 
     Protected Overrides Function GetViewQuery() As String

@@ -45,8 +45,7 @@ Imports belmevel.BELMEVELDebug
 
 #Region "Overrides for XML"
 	Public Overloads Function GetXML() As String
-           Dim xml As String = MyBase.GetXml
-		Return xml
+		Return MyBase.GetXml
 	End Function
 
 #End Region 'Overrides for XML

@@ -388,8 +388,7 @@ Public Class StockItemDefaultLedgerListView
         ' A failure while building the entity is rethrown as the view's Exception, not the
         ' original one.
         Try
-            Dim Entity As StockItemDefaultLedgerList = New StockItemDefaultLedgerList(Me, row)
-            Return Entity
+            Return New StockItemDefaultLedgerList(Me, row)
         Catch
             Throw Me.Exception
         End Try

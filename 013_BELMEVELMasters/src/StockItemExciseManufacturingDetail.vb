@@ -195,8 +195,7 @@ Public Class StockItemExciseManufacturingDetailView
     Protected Overrides Function GetEntityFromDataRow(ByVal row As System.Data.DataRow) As IBaseEntity
         ' Construction errors are rethrown as the view's Exception.
         Try
-            Dim Entity As StockItemExciseManufacturingDetail = New StockItemExciseManufacturingDetail(Me, row)
-            Return Entity
+            Return New StockItemExciseManufacturingDetail(Me, row)
         Catch
             Throw Me.Exception
         End Try

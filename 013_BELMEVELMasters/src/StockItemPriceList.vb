@@ -346,8 +346,7 @@ Public Class StockItemPriceListDetailView
     End Function
     Protected Overrides Function GetEntityFromDataRow(ByVal row As System.Data.DataRow) As IBaseEntity
         Try
-            Dim Entity As StockItemPriceListDetail = New StockItemPriceListDetail(Me, row)
-            Return Entity
+            Return New StockItemPriceListDetail(Me, row)
         Catch
             Throw Me.Exception
         End Try
@@ -393,8 +392,7 @@ Public Class StockItemPriceListView
     Protected Overrides Function GetEntityFromDataRow(ByVal row As System.Data.DataRow) As IBaseEntity
         ' Construction errors are rethrown as the view's Exception.
         Try
-            Dim Entity As StockItemPriceList = New StockItemPriceList(Me, row)
-            Return Entity
+            Return New StockItemPriceList(Me, row)
         Catch
             Throw Me.Exception
         End Try

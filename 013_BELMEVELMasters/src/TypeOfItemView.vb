@@ -41,8 +41,7 @@ Imports System.Xml
 
 #Region "Overrides for XML"
 	Public Overloads Function GetXML() As String
-           Dim xml As String = MyBase.GetXml
-		Return xml
+		Return MyBase.GetXml
 	End Function
 #End Region 'Overrides for XML
 #End Region 'Public Methods & Properties

@@ -780,8 +780,7 @@ End Class
     End Property
 
     Public Function CreateVoucherType() As IVoucherType Implements IVoucherTypeView.CreateVoucherType
-        Dim mRow As IVoucherType = New Masters.VoucherTypes(Me)
-        Return mRow
+        Return New Masters.VoucherTypes(Me)
     End Function
 
     Public Overrides Function GetByPrimaryKey(ByVal id As Integer) As IBaseEntity
