@@ -469,7 +469,7 @@ Public Class frmPhysicalStock
         Dim Counter As Integer
         Dim ovh As VoucherMaster
         ' With no object for the current ID, a temporary voucher is created and loaded as ID 0.
-        ovh = objVoucher.CreateObject(CType(currentVoucherID, Integer))
+        ovh = objVoucher.CreateObject(currentVoucherID)
         If ovh Is Nothing Then
             objVoucher.New_Temp_Voucher()
             ovh = objVoucher.CreateObject(0)
