@@ -217,9 +217,9 @@ Public Class ConversionCurrencyParser
 
         Amount = ""
 
-        sTempBaseSign = CStr(Sign) & dBaseAddition
+        sTempBaseSign = Sign & dBaseAddition
         If (Sign & dBaseAddition).Length = 1 Then
-            sTempBaseSign = CStr(Amount)
+            sTempBaseSign = Amount
         End If
 
 
@@ -240,11 +240,11 @@ Public Class ConversionCurrencyParser
             Amount = MyMatch.Groups("Symbol2").Value
         End If
 
-        sTempForeignSign = CStr(Sign) & dForeignAddition
+        sTempForeignSign = Sign & dForeignAddition
 
         ' A lone '/' or a one-character symbol replaces the foreign name with the Symbol2 text.
         If (Sign & dForeignAddition).Length = 1 Then
-            sTempForeignSign = CStr(Amount)
+            sTempForeignSign = Amount
         End If
 
         If sTempForeignAmount = "0" Then

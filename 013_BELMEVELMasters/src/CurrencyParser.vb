@@ -483,9 +483,9 @@ Public Class CurrencyParser
         ' dBaseAddition is Nothing unless '=' matched, and concatenation treats Nothing as "".
         ' When symbol plus marker is one character long, e.g. '=' alone, the base name comes from
         ' the Value4 text instead.
-        sTempBaseSign = CStr(Sign) & dBaseAddition
+        sTempBaseSign = Sign & dBaseAddition
         If (Sign & dBaseAddition).Length = 1 Then
-            sTempBaseSign = CStr(Amount)
+            sTempBaseSign = Amount
         End If
 
         If sTempBaseAmount = "0" Then
@@ -510,11 +510,11 @@ Public Class CurrencyParser
             Amount = MyMatch.Groups("Symbol4").Value
         End If
 
-        sTempForeignSign = CStr(Sign) & dForeignAddition
+        sTempForeignSign = Sign & dForeignAddition
 
         ' A lone '/' or a one-character symbol replaces the foreign name with the Symbol4 text.
         If (Sign & dForeignAddition).Length = 1 Then
-            sTempForeignSign = CStr(Amount)
+            sTempForeignSign = Amount
         End If
 
         If sTempForeignAmount = "0" Then

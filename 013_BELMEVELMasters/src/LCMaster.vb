@@ -246,7 +246,7 @@ Public Class LCMaster
         Dim clone As LCMaster = CType(Me.Clone, LCMaster)
         clone.LCName = newName
         If clone.IsValid Then
-            If Not CType(clone, LCMaster).InternalSave Then
+            If Not clone.InternalSave Then
                 Throw New ApplicationException("RES_SaveFailed")
             End If
         Else

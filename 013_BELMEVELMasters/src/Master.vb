@@ -438,7 +438,7 @@ Public Class UDFHelper
 #Region "Complete Operation in Database"
 
     Private Sub insertUDFDetails()
-        Dim Obj As IUDF = CType(mUDF, IUDF)
+        Dim Obj As IUDF = mUDF
 
         CompanyConnect.insert("S_MST_UDF", New Dictionary(Of String, String) From {
             {"MT_TABLE", Obj.TableName}, {"MT_FIELD", Obj.FieldName}, {"MT_CAPTION", Obj.Caption},
@@ -448,14 +448,14 @@ Public Class UDFHelper
     End Sub
 
     Private Sub ModifyUDFDetails()
-        Dim Obj As IUDF = CType(mUDF, IUDF)
+        Dim Obj As IUDF = mUDF
 
         CompanyConnect.execute("UPDATE S_MST_UDF SET MT_CAPTION = @p0, MT_FIELDSIZE = @p1, MT_FIELDDATATYPE = @p2, MT_DESCRIPTION = @p3, MT_DEFAULTVALUE = @p4, MT_VALUELIST = @p5, MT_VALIDATESTRING = @p6 WHERE MT_PRIMARYID = @p7",
             Obj.Caption, Obj.FieldSize, CInt(Obj.FieldDataType), Obj.Description, Obj.DefaultValue, Obj.ValueList, Obj.ValidationString, Obj.PrimaryKey)
     End Sub
 
     Private Sub DeleteUDFDetails()
-        Dim Obj As IUDF = CType(mUDF, IUDF)
+        Dim Obj As IUDF = mUDF
 
         CompanyConnect.execute("DELETE FROM S_MST_UDF WHERE MT_PRIMARYID = @p0", Obj.PrimaryKey)
     End Sub

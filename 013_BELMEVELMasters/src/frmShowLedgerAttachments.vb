@@ -66,7 +66,7 @@ Public Class frmShowLedgerAttachments
 
             Case GetType(Ledger).Name
                 Dim currentAttachments As AttachmentCollection
-                currentAttachments = TryCast(OwnerEntity, ILedger).GetAttachments()
+                currentAttachments = OwnerEntity.GetAttachments()
                 For Each att As Attachment In currentAttachments
                     Dim lnk As New LinkLabel
                     lnk.SuspendLayout()
