@@ -1,3 +1,6 @@
-Partial Class DlgConfigureCheque
+''' <summary>
+''' Partial with its designer file, which declares its members.
+''' </summary>
+Partial Public Class DlgConfigureCheque
 
 End Class
