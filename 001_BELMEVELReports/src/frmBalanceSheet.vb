@@ -1,7 +1,7 @@
 Imports BELMEVEL.Reports.Collection.BalanceSheet
 
 ''' <summary>
-''' The balance sheet window (R8, window WID.Reports.FinalAccounts.BalanceSheet, options dialog
+''' The balance sheet window (window WID.Reports.FinalAccounts.BalanceSheet, options dialog
 ''' DlgCRBalanceSheet): the liabilities and the assets as at the options' end date, group by group
 ''' (with their ledgers when Detailed), side by side (liabilities on the left unless the alignment is
 ''' LeftAlign) or one under the other (ShowVertical, with each row's share of its side when ShowPercent),

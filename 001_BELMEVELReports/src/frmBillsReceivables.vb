@@ -97,7 +97,6 @@ Partial Public Class frmBillsReceivables
     ''' </summary>
     Private Sub MakeColumn()
 
-        'CR17548 -CR154815
         'This line added in order to display Symbol of currency in Billwise Outstanding,Billwise ageing etc.
         Dim CurrencyFormat As String = GetCurrencyFormat(CInt(Me.DisplayOptions.DefCurrency))
         With Me.grd
@@ -130,7 +129,6 @@ Partial Public Class frmBillsReceivables
             .Item(1, ECOL.Total_Days) = mlstrTotalDays
             .ColWidth(ECOL.Total_Days) = 40
             .Cols(ECOL.Total_Days).TextAlign = Syncfusion.Windows.Forms.Grid.GridTextAlign.Center
-            'CR17548 -CR154815
             .Item(0, ECOL.Vch_Amount) = CurrencyFormat
             .Item(1, ECOL.Vch_Amount) = "Amount in " & gCurrencyShortName
             .ColWidth(ECOL.Vch_Amount) = 105
@@ -353,7 +351,6 @@ Partial Public Class frmBillsReceivables
         '! Added to retrieve Cost Center data in Report Customization
         gDefCostCenter = Me.DisplayOptions.strCostCenterID
         strLedgerXml = DisplayOptions.strLedgerXML
-        'CR20187
         gDefCurrency = Me.DisplayOptions.DefCurrency
         strTransFilterXml = DisplayOptions.strTransFilterXml
 

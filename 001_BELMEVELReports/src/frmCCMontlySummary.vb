@@ -1,5 +1,5 @@
 ''' <summary>
-''' The cost centre monthly summary window (R7, window WID.Reports.CostCentres.MonthlyCostCentre,
+''' The cost centre monthly summary window (window WID.Reports.CostCentres.MonthlyCostCentre,
 ''' options dialog DlgCRCCMontlySummary), on the ledger monthly summary's pattern: what was
 ''' allocated to the cost centre its options name (all when none), month by month over the period
 ''' (debits, credits, the nett of the month), and the totals below.

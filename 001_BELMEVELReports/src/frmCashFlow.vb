@@ -1,7 +1,7 @@
 Imports BELMEVEL.Reports.Collection.BalanceSheet
 
 ''' <summary>
-''' The cash flow window (R11, window WID.Reports.CashFundFlow.Cash, options dialog DlgCRCashFlow):
+''' The cash flow window (window WID.Reports.CashFundFlow.Cash, options dialog DlgCRCashFlow):
 ''' what came into the cash and bank accounts and what went out of them over the options' period,
 ''' group by group (with their ledgers when ShowDetail), side by side or vertical (CashFlowMergeData),
 ''' with the totals and the nett flow below.

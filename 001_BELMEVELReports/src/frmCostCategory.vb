@@ -1,5 +1,5 @@
 ''' <summary>
-''' The cost category summary window (R7, window WID.Reports.CostCentres.CategorySummary, options
+''' The cost category summary window (window WID.Reports.CostCentres.CategorySummary, options
 ''' dialog DlgCRCostCategory), on the cost centre break-up's pattern: each cost category with its
 ''' cost centres, what was allocated to them over the period (debits, credits) and the totals.
 ''' </summary>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The cost centre break-up window (R7, window WID.Reports.CostCentres.CostCentreBreakUp, options
+''' The cost centre break-up window (window WID.Reports.CostCentres.CostCentreBreakUp, options
 ''' dialog DlgCRCostCentreBreakup): each cost centre (or the one its options name) with the
 ''' ledgers whose lines were allocated to it over the period, their debits and credits, and the
 ''' totals below (DALCostCentre.GetAllocations).

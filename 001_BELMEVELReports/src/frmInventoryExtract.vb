@@ -1,7 +1,7 @@
 Imports BELMEVEL.Reports.Collection.StockSummary
 
 ''' <summary>
-''' The inventory extract window (R13, window WID.Reports.InventoryBooks.InventoryExtract, options
+''' The inventory extract window (window WID.Reports.InventoryBooks.InventoryExtract, options
 ''' dialog DlgCRInventoryExtract), on the voucher extract's pattern: the stock items the vouchers of
 ''' a type (all types by default) moved over the period, with what came in and went out of each
 ''' (quantity, rate, value; InventoryExtractData) and the totals below.

@@ -1,7 +1,7 @@
 Imports BELMEVEL.Reports.Collection.TransferAnalysis
 
 ''' <summary>
-''' The ledger analysis window (R35, window WID.Reports.MovementAnalysis.LedgerAnalysis, options ParamLedgerAnalysis,
+''' The ledger analysis window (window WID.Reports.MovementAnalysis.LedgerAnalysis, options ParamLedgerAnalysis,
 ''' options dialog DlgCRLedgerAnalysis), laid out as the transfer analysis: the items the vouchers of a ledger bought
 ''' (purchases) and sold (sales) over the period, with quantity, rate and value (LedgerAnalysisData), and the totals below.
 ''' </summary>

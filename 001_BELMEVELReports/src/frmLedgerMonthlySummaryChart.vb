@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Chart form. Its base class, frmChartBase, and its layout come from the designer partial.
-''' The chart of the ledger monthly summary (R6): the debits and credits of the ledger (or group)
+''' The chart of the ledger monthly summary: the debits and credits of the ledger (or group)
 ''' its options name, month by month over the period, as bars (frmLedgerMonthlySummary's figures).
 ''' </summary>
 Friend Class frmLedgerMonthlySummaryChart

@@ -1,7 +1,7 @@
 Imports BELMEVEL.Reports.Collection.MonthlyCashFlow
 
 ''' <summary>
-''' The monthly cash flow window (R11, window WID.Reports.CashFundFlow.MonthlyCash, options dialog
+''' The monthly cash flow window (window WID.Reports.CashFundFlow.MonthlyCash, options dialog
 ''' DlgCRMonthlyCashFlow), on the cash flow's pattern: what came into and went out of the cash and
 ''' bank accounts in each month (or quarter, or the whole period) of the options' period, with the
 ''' nett flow (MonthlyCashFlowData), the totals below and, when the options ask, the averages.

@@ -1,7 +1,7 @@
 Imports BELMEVEL.Reports.Collection.MonthlyFundFlow
 
 ''' <summary>
-''' The monthly fund flow window (R11, window WID.Reports.CashFundFlow.MonthlyFund, options dialog
+''' The monthly fund flow window (window WID.Reports.CashFundFlow.MonthlyFund, options dialog
 ''' DlgCRMonthlyFundFlow), on the monthly cash flow's pattern: the working capital at the start and
 ''' at the end of each month (or quarter) of the options' period and the funds it gained
 ''' (MonthlyFundFlowData), the totals below and, when the options ask, the averages.

@@ -168,10 +168,9 @@ Public Class frmOrderDetails
         'Sets properties for the Newly created Grid Control
         InitialiseGrid()
 
-        'TFS00166875:Report Columns are not properly displayed with extra space. So, Resize Event is called 
+        'Report Columns are not properly displayed with extra space. So, Resize Event is called 
         'on Form Load to display the window in correct size.
-        'End of TFS00166875
-        Me.frmNewOrderDetails_Resize(Me, New System.EventArgs)  'TFS00170928
+        Me.frmNewOrderDetails_Resize(Me, New System.EventArgs)
 
     End Sub
 

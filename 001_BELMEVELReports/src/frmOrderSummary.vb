@@ -312,10 +312,9 @@ Partial Public Class frmOrderSummary
     ''' </summary>
     Private Sub frmStockSummaryNew_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         InitialiseGrid()
-        'TFS00166875:Report Columns are not properly displayed with extra space. So, Resize Event is called 
+        'Report Columns are not properly displayed with extra space. So, Resize Event is called 
         'on Form Load to display the window in correct size.
-        'End of TFS00166875
-        Me.frmStockSummaryNew_Resize(Me, e)   'TFS00170928
+        Me.frmStockSummaryNew_Resize(Me, e)
     End Sub
 #End Region
 

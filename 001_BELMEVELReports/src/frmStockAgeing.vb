@@ -1,5 +1,5 @@
 ''' <summary>
-''' The stock ageing analysis (R30): each stock item's stock on hand as on the report's date by how
+''' The stock ageing analysis: each stock item's stock on hand as on the report's date by how
 ''' long it has been held (StockAgeingAnalysisManager), quantities or amounts as the options show.
 ''' Its options (ParamNewStockAgeingAnalysis), options dialog (DlgCRStockAgeing) and data stand in
 ''' the files, its window did not: written on the pattern of its siblings (frmStockSummaryNew).

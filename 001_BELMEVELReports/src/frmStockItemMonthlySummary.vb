@@ -1,7 +1,7 @@
 Imports Syncfusion.Windows.Forms.Grid
 
 ''' <summary>
-''' The stock item monthly summary (R26): the item's inwards, outwards and closing stock month by
+''' The stock item monthly summary: the item's inwards, outwards and closing stock month by
 ''' month (ItemMonthlySummaryNew) with the period's totals. Its options (ParamItemMonthlySummary),
 ''' options dialog (DlgCRStockItemMonthlySummary) and data class stand in the files, its window did
 ''' not: written on the pattern of its sibling frmLedgerMonthlySummary.

@@ -1,7 +1,7 @@
 Imports BELMEVEL.Reports.Collection.TransferAnalysis
 
 ''' <summary>
-''' The transfer analysis window (R35, window WID.Reports.MovementAnalysis.TransferAnalysis, options
+''' The transfer analysis window (window WID.Reports.MovementAnalysis.TransferAnalysis, options
 ''' ParamTransferAnalysis, options dialog DlgCRTransferAnalysis), on the inventory extract's pattern: the items
 ''' the journals of a stock or manufacturing journal type produced and consumed over the period, with the
 ''' quantity, rate and value of each side (TransferAnalysisData), and the totals below.

@@ -1,7 +1,7 @@
 Imports BELMEVEL.Reports.Collection.TrialBalance
 
 ''' <summary>
-''' The trial balance window (R12): each ledger's closing balance, debit or credit, as at the
+''' The trial balance window: each ledger's closing balance, debit or credit, as at the
 ''' options' end date (TrialBalanceData), and the totals of both sides below.
 ''' </summary>
 Public Class frmTrialBalance
