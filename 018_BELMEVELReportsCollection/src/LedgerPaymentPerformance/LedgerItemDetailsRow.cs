@@ -82,8 +82,7 @@ namespace BELMEVEL.Reports.Collection.LedgerPaymentPerformance
 
         public override string ToString()
         {
-            String s = null;
-            return s;
+            return null;
         }
         #endregion
 

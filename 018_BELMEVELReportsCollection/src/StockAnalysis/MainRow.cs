@@ -134,8 +134,7 @@ namespace BELMEVEL.Reports.Collection.StockAnalysis
 
         public override string ToString()
         {
-            String s = null;
-            return s;
+            return null;
         }
         #endregion
 

@@ -14,14 +14,12 @@ using System;
         /// </summary>
         public static string GetForexQuery(DateTime startDate, DateTime endDate, Boolean IsforBalanceSheet)
         {
-            string query = null;
-            return query;
+            return null;
         }
 
         public static string GetForexQueryForBillWise(DateTime startDate, DateTime endDate)
         {
-            string query = null;
-            return query;
+            return null;
         }
 
         /// <summary>
@@ -30,8 +28,7 @@ using System;
         /// </summary>
         public static string LedgerForexGainLossQuery(DateTime endDate, string ledgerID)
         {
-            string query = null;
-            return query;
+            return null;
         }
 
         /// <summary>
@@ -40,19 +37,16 @@ using System;
         /// </summary>
         public static string GetJobWorkAnalysisTransferQuery(DateTime startDate, DateTime endDate, string godownIDs)
         {
-            string query = null;
-            return query;
+            return null;
         }
         public static string GetJobWorkAnalysisConsumptionQuery(DateTime startDate, DateTime endDate, string godownIDs)
         {
-            string query = null;
-            return query;
+            return null;
         }
 
         public static string GetJobWorkAnalysisInwardLessQuery(DateTime startDate, DateTime endDate, string godownIDs)
         {
-            string query = null;
-            return query;
+            return null;
         }
 
         /// <summary>
@@ -61,37 +55,31 @@ using System;
         /// </summary>
         public static string GetProjectJobWorkAnalysisTransferQuery(DateTime startDate, DateTime endDate, string projectIDs)
         {
-            string query = null;
-            return query;
+            return null;
         }
 
         public static string GetProjectJobWorkAnalysisConsumptionQuery(DateTime startDate, DateTime endDate, string projectIDs)
         {
-            string query = null;
-            return query;
+            return null;
         }
 
         public static string GetProjectJobWorkAnalysisInwardLessQuery(DateTime startDate, DateTime endDate, string projectIDs)
         {
-            string query = null;
-            return query;
+            return null;
         }
 
         public static string GetMaterialTransferQuery(DateTime startDate, DateTime endDate, string godownIDs)
         {
-            string query = null;
-            return query;
+            return null;
         }
         public static string GetMaterialConsumptionQuery(DateTime startDate, DateTime endDate, string godownIDs)
         {
-            string query = null;
-            return query;
+            return null;
         }
 
         public static string GetMaterialInwardLessQuery(DateTime startDate, DateTime endDate, string godownIDs)
         {
-            string query = null;
-            return query;
+            return null;
         }
 
         /// <summary>
@@ -99,20 +87,17 @@ using System;
         /// </summary>
         public static string GetProjectMaterialTransferQuery(DateTime startDate, DateTime endDate, string projectIDs, string godownIDs)
         {
-            string query = null;
-            return query;
+            return null;
         }
 
         public static string GetProjectMaterialConsumptionQuery(DateTime startDate, DateTime endDate, string projectIDs, string godownIDs)
         {
-            string query = null;
-            return query;
+            return null;
         }
 
         public static string GetProjectMaterialInwardLessQuery(DateTime startDate, DateTime endDate, string projectIDs, string godownIDs)
         {
-            string query = null;
-            return query;
+            return null;
         }
 
         /// <summary>
@@ -120,13 +105,11 @@ using System;
         /// </summary>
         public static string GetSalesOrderOutstandingQuery(DateTime startDate, DateTime endDate)
         {
-            string query = null;
-            return query;
+            return null;
         }
         public static string GetPurchaseOrderOutstandingQuery(DateTime startDate, DateTime endDate)
         {
-            string query = null;
-            return query;
+            return null;
         }
     }
 }
