@@ -47,8 +47,7 @@ Public Class DepreciationVoucherData
     ''' </summary>
     Private Function GetDepreciationRate() As Decimal
         Try
-            Dim StrDepreciationRate As String = DatabaseLayer.DBLedger.GetRate(DisplayOptions.LedgerID)
-            Return StrDepreciationRate
+            Return DatabaseLayer.DBLedger.GetRate(DisplayOptions.LedgerID)
 
         Catch
 

@@ -25,8 +25,7 @@ Public Class ExciseRG_IData
     End Sub
 
     Public Function GetData() As Object Implements IReportData.GetData
-        Dim records As Object = FillDataSet()
-        Return records
+        Return FillDataSet()
     End Function
 
     Public Property Options() As Object Implements IReportData.Options

@@ -214,9 +214,7 @@ End Class
 
     End Function
     Public Function GetData() As Object Implements IReportData.GetData
-        Dim ds As Collection.VATClassificationVouchers.Data
-        ds = PutVATData()
-        Return ds
+        Return PutVATData()
     End Function
 
     Public Property Options() As Object Implements IReportData.Options

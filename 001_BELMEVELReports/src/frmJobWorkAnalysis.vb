@@ -428,9 +428,7 @@ Partial Public Class frmJobWorkAnalysis
     ''' The export is taken from grd as it stands at the time of the call.
     ''' </summary>
     Protected Overrides Function GetXML() As String
-        Dim doc As String
-        doc = grd.GetXML()
-        Return doc
+        Return grd.GetXML()
     End Function
 
 End Class
