@@ -117,7 +117,7 @@ namespace BELMEVEL.Reports.Collection.VATComputation
 			}
 			if (this.VatAmount != (rhs.VatAmount))
 			{
-				return ((decimal)(this.VatAmount)).CompareTo(rhs.VatAmount);
+				return this.VatAmount.CompareTo(rhs.VatAmount);
 			}
 			return 0;
 		}
