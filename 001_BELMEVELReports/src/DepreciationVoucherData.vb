@@ -76,22 +76,22 @@ Public Class DepreciationVoucherData
     End Function
 
     Private Function GetDepreciationAdditionDetails() As VoucherDetailRowCollection
-        Return FactoryDepreciation.GetVoucherRowsAddition(CInt(DisplayOptions.LedgerID))
+        Return FactoryDepreciation.GetVoucherRowsAddition(DisplayOptions.LedgerID)
 
     End Function
 
     Private Function GetDepreciationDeductionDetails() As VoucherDetailRowCollection
-        Return FactoryDepreciation.GetVoucherRowsDeduction(CInt(DisplayOptions.LedgerID))
+        Return FactoryDepreciation.GetVoucherRowsDeduction(DisplayOptions.LedgerID)
 
     End Function
 
     Private Function GetDepreciationAdditionDetailsForBillWise() As VoucherDetailRowCollection
-        Return FactoryDepreciation.GetVoucherRowsAdditionForBillWise(CInt(DisplayOptions.LedgerID))
+        Return FactoryDepreciation.GetVoucherRowsAdditionForBillWise(DisplayOptions.LedgerID)
 
     End Function
 
     Private Function GetDepreciationDeductionDetailsForBillWise() As VoucherDetailRowCollection
-        Return FactoryDepreciation.GetVoucherRowsDeductionForBillWise(CInt(DisplayOptions.LedgerID))
+        Return FactoryDepreciation.GetVoucherRowsDeductionForBillWise(DisplayOptions.LedgerID)
 
     End Function
 #End Region

@@ -17,7 +17,7 @@ Partial Public Class DlgCRBalanceSheet
 #End Region
 
     Public Sub New(ByVal prop As ParamBalanceSheet, ByVal strWindowID As String, Optional ByVal bFontTab As Boolean = True, Optional ByVal bChartTab As Boolean = True, Optional ByVal bDateTab As Boolean = True, Optional ByVal eTab As eTabIndex = 3, Optional ByVal iUserTabIndex As Integer = 0, Optional ByVal selectControl As Object = Nothing, Optional ByVal bShowAppearanceOfName As Boolean = False)
-        MyBase.New(DirectCast(prop, ParamBase), strWindowID, bFontTab, bChartTab, bDateTab, eTab, iUserTabIndex, selectControl, bShowAppearanceOfName)
+        MyBase.New(prop, strWindowID, bFontTab, bChartTab, bDateTab, eTab, iUserTabIndex, selectControl, bShowAppearanceOfName)
         'This call is required by the Windows Form Designer.
         InitializeComponent()
 

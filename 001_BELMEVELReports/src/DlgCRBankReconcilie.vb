@@ -19,7 +19,7 @@ Partial Public Class DlgCRBankReconcilie
 #End Region
 
     Public Sub New(ByVal prop As ParamDayBook, ByVal strWindowID As String, Optional ByVal bFontTab As Boolean = True, Optional ByVal bChartTab As Boolean = True, Optional ByVal bDateTab As Boolean = True, Optional ByVal eTab As eTabIndex = 3, Optional ByVal iUserTabIndex As Integer = 0, Optional ByVal selectControl As Object = Nothing)
-        MyBase.New(DirectCast(prop, ParamBase), strWindowID, bFontTab, bChartTab, bDateTab, eTab, iUserTabIndex, selectControl)
+        MyBase.New(prop, strWindowID, bFontTab, bChartTab, bDateTab, eTab, iUserTabIndex, selectControl)
         'This call is required by the Windows Form Designer.
         InitializeComponent()
 

@@ -84,7 +84,7 @@ Imports SmartListFactory = BELMEVEL.DesktopSmartListFactory
         ' common report properties.
         If TypeOf DisplayOptions Is ParamCst Then
             UpdateCommonReportProperties(DisplayOptions)
-            Dim cp As ParamCst = CType(DisplayOptions, ParamCst)
+            Dim cp As ParamCst = DisplayOptions
 
 
             cp.chkAll = chkAll.Checked

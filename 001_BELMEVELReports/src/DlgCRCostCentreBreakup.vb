@@ -130,7 +130,7 @@ Imports BELMEVEL.DesktopSmartListFactory
         ' common report properties.
         If TypeOf DisplayOptions Is ParamCostCentre Then
             UpdateCommonReportProperties(DisplayOptions)
-            Dim cp As ParamCostCentre = CType(DisplayOptions, ParamCostCentre)
+            Dim cp As ParamCostCentre = DisplayOptions
 
 
             ' Checked is a Boolean; UpdateControls reads these fields back through CBool on the

@@ -87,7 +87,7 @@ Public Class DlgCRFundFlow
                 Or TypeOf ctl Is Landevel.UI.XpComboBox Then
                     cgt.Value = CStr(CType(ctl, Landevel.UI.XpComboBox).SelectedIndex)
                 Else
-                    cgt.Value = CStr(ctl.Text)
+                    cgt.Value = ctl.Text
                 End If
             Catch
             End Try

@@ -8,7 +8,7 @@ Public Class DlgCRRG23APartI
         Me.DisplayOptions = prop
         'This call is required by the Windows Form Designer.
         InitializeComponent()
-        UpdateControls(CType(prop.Clone, Object))
+        UpdateControls(prop.Clone)
     End Sub
 
     Public DisplayOptions As Reports.ParamRG23_A_PartI

@@ -14,7 +14,7 @@ Public Class DlgCRRG23CPartII
         InitializeComponent()
         ' DisplayOptions ends up as the object returned by prop.Clone, not the prop that was
         ' passed in.
-        UpdateControls(CType(prop.Clone, Object))
+        UpdateControls(prop.Clone)
     End Sub
 
     Public DisplayOptions As Reports.ParamRG23_C_PartII

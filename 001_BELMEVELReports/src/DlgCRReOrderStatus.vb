@@ -15,7 +15,7 @@ Public Class DlgCRReOrderStatus
 
         'This call is required by the Windows Form Designer.
         InitializeComponent()
-        UpdateControls(CType(prop.Clone, Object))
+        UpdateControls(prop.Clone)
     End Sub
 
     Public DisplayOptions As ParamReOrderStatus

@@ -115,9 +115,9 @@ Public Class DlgCRSerialNumberDetails
                 .SerialNumber = Nothing
             End If
 
-            .ShowNarration = CBool(Me.CheckBox1.Checked)
-            .ShowGodownColumn = CBool(Me.CheckBox2.Checked)
-            .ShowWarrantyDetails = CBool(Me.chkWarrantyDetails.Checked)
+            .ShowNarration = Me.CheckBox1.Checked
+            .ShowGodownColumn = Me.CheckBox2.Checked
+            .ShowWarrantyDetails = Me.chkWarrantyDetails.Checked
         End With
 
     End Sub

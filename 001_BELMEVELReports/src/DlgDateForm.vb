@@ -316,7 +316,7 @@ End Module
 
         Me.Ageing(StockValuation.eValuationMethod.FIFO, Me.DisplayOptions.AsonDate)
 
-        Return CType(data, Object)
+        Return data
     End Function
 
     Public Property Options() As Object Implements IReportData.Options

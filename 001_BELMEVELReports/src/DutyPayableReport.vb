@@ -20,7 +20,7 @@ Public Class DutyPayableReport
         frm.ShowDialog()
         ' The dialog result is not checked, so the options are read back from the form even when
         ' the dialog is cancelled.
-        Me.DisplayOptions = CType(frm.DisplayOptions, ParamRG23_A_PartII)
+        Me.DisplayOptions = frm.DisplayOptions
     End Sub
 
     ''' <summary>

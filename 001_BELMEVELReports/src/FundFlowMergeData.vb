@@ -150,7 +150,7 @@ Imports tr = BELMEVEL.Reports.Data.FundFlowTableAdapters
         ReDim Preserve Paramopts(ParamCount)
         Paramopts(ParamCount) = Objcopy
 
-        Return CType(Paramopts, ParamFundFlow())
+        Return Paramopts
     End Function
 #End Region
 

@@ -165,7 +165,7 @@ Imports tr = BELMEVEL.Reports.Data.JobWorkAnalysisTableAdapters
         ReDim Preserve Paramopts(ParamCount)
         Paramopts(ParamCount) = Objcopy
 
-        Return CType(Paramopts, ParamJobWorkAnalysis())
+        Return Paramopts
     End Function
 #End Region
 

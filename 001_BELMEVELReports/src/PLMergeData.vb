@@ -151,7 +151,7 @@ Imports BELMEVEL.Reports.Collection.BalanceSheet
         ReDim Preserve Paramopts(ParamCount)
         Paramopts(ParamCount) = Objcopy
 
-        Return CType(Paramopts, ParamProfitLoss())
+        Return Paramopts
     End Function
 #End Region
 

@@ -73,7 +73,7 @@ Partial Public Class frmPrintPreview
         'renders the preview
         If Not UtilityLibrary.LookAndFeel.IsRunningOnMono Then
             'On mono this causes a crash
-            ppvPrintPreviewControl1.Document = CType(Me.pd, PrintDocument)
+            ppvPrintPreviewControl1.Document = Me.pd
         Else
             ' There (no printer installed) the first page is drawn here and shown as the preview's picture.
             ppvPrintPreviewControl1.BackgroundImage = Me.pd.DrawFirstPage()

@@ -297,7 +297,7 @@ End Class
             ' the current options.
             If System.IO.File.Exists(fileName) Then
                 DisplayOptions = New ParamCertificates
-                ReportOptions.DeSerialize(CType(DisplayOptions, Object), fileName)
+                ReportOptions.DeSerialize(DisplayOptions, fileName)
                 ParamToControl()
             Else
                 ' This resolves to the Object overload, because ParamCertificates widens only to

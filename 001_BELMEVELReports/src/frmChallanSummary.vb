@@ -209,7 +209,7 @@ End Class
         Try
             If System.IO.File.Exists(fileName) Then
                 DisplayOptions = New ParamChallanSummary
-                ReportOptions.DeSerialize(CType(DisplayOptions, Object), fileName)
+                ReportOptions.DeSerialize(DisplayOptions, fileName)
                 ParamToControl()
             Else
                 If DisplayOptions Is Nothing Then DisplayOptions = New ParamChallanSummary

@@ -355,7 +355,7 @@ Public Class frmPhysicalStockWorksheet
         If value = Nothing Then
             Return ""
         Else
-            Return CStr(value.ToString(sFormat))
+            Return value.ToString(sFormat)
         End If
 
 

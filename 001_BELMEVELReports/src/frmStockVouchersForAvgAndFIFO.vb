@@ -322,7 +322,7 @@ Partial Public Class frmStockVouchers : Inherits BaseReports : Implements IRepor
             Select Case True
                 Case lowerData.isVchOrSub
                     Dim objVoucher As Inventory.VoucherData
-                    objVoucher = CType(CType(lowerData, Collection.StockVouchers.VoucherRow).PostingRef, Inventory.VoucherData)
+                    objVoucher = CType(lowerData.PostingRef, Inventory.VoucherData)
                     If objVoucher.PostingID <> 0 Then Grd(iRow, ECOL.mDate).Text = objVoucher.VoucherDate.ToString("d-MMM-yyyy")
                     Grd(iRow, ECOL.Particulars).Text = objVoucher.Particulars
                     Grd(iRow, ECOL.Vch_Details).Text = Trim(objVoucher.VoucherType & " " & objVoucher.VoucherNo)

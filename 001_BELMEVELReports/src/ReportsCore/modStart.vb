@@ -37,7 +37,7 @@ Public Module modStart
 		' up until VB returned the HIBYTE of this API. Now it returns the entire value, which includes toggle information
 		'   Make sure the "Key is pressed" flag is set (-32768 is &h8000 or 1000000000000000)
 
-		nTmp = CShort(GetKeyState(nVirtKeyCode))
+		nTmp = GetKeyState(nVirtKeyCode)
 
         Return (nTmp And -32768) <> 0
 	End Function
