@@ -54,21 +54,21 @@ Public Class DlgCRForm27A1
     End Sub
 
     Public Sub UpdateReportParameters() Implements IReportCustomizeDialog.UpdateReportParameters
-        Dim cgt As CustomizeProperty
-        For Each cgt In Me.DisplayOptions
+        Dim cpt As CustomizeProperty
+        For Each cpt In Me.DisplayOptions
 
             ' A failure on one property is swallowed, so that property keeps its old value and the
             ' remaining ones are still saved.
             Try
-                Dim ctl As Control = GetControl(Me.TabControlExt2, Me.DisplayOptions, cgt)
+                Dim ctl As Control = GetControl(Me.TabControlExt2, Me.DisplayOptions, cpt)
                 If TypeOf ctl Is UI.Controls.ListViewWithCheckBoxes Then
-                    cgt.Value = CStr(CType(ctl, UI.Controls.ListViewWithCheckBoxes).Checked)
+                    cpt.Value = CStr(CType(ctl, UI.Controls.ListViewWithCheckBoxes).Checked)
                 ElseIf TypeOf ctl Is UI.Controls.TallyDateBlank _
                 Or TypeOf ctl Is UI.Controls.AutoCompleteCombo _
                 Or TypeOf ctl Is Landevel.UI.XpComboBox Then
-                    cgt.Value = CStr(CType(ctl, Landevel.UI.XpComboBox).SelectedIndex)
+                    cpt.Value = CStr(CType(ctl, Landevel.UI.XpComboBox).SelectedIndex)
                 Else
-                    cgt.Value = ctl.Text
+                    cpt.Value = ctl.Text
                 End If
             Catch
             End Try

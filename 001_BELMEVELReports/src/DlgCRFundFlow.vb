@@ -71,23 +71,23 @@ Public Class DlgCRFundFlow
     End Sub
 
     Public Sub UpdateReportParameters() Implements IReportCustomizeDialog.UpdateReportParameters
-        Dim cgt As CustomizeProperty
-        For Each cgt In Me.DisplayOptions
+        Dim cpt As CustomizeProperty
+        For Each cpt In Me.DisplayOptions
 
             ' A failure on one property is swallowed, which leaves that property's old value and
             ' still saves the rest.
             Try
-                Dim ctl As Control = GetControl(Me.TabControlExt2, Me.DisplayOptions, cgt)
+                Dim ctl As Control = GetControl(Me.TabControlExt2, Me.DisplayOptions, cpt)
                 If TypeOf ctl Is UI.Controls.ListViewWithCheckBoxes Then
                     ' Stored as "True" or "False", the form CBool reads back when the dialog
                     ' loads.
-                    cgt.Value = CStr(CType(ctl, UI.Controls.ListViewWithCheckBoxes).Checked)
+                    cpt.Value = CStr(CType(ctl, UI.Controls.ListViewWithCheckBoxes).Checked)
                 ElseIf TypeOf ctl Is UI.Controls.TallyDateBlank _
                 Or TypeOf ctl Is UI.Controls.AutoCompleteCombo _
                 Or TypeOf ctl Is Landevel.UI.XpComboBox Then
-                    cgt.Value = CStr(CType(ctl, Landevel.UI.XpComboBox).SelectedIndex)
+                    cpt.Value = CStr(CType(ctl, Landevel.UI.XpComboBox).SelectedIndex)
                 Else
-                    cgt.Value = ctl.Text
+                    cpt.Value = ctl.Text
                 End If
             Catch
             End Try

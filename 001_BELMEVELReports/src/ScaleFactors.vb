@@ -370,11 +370,11 @@ Imports DRADEREL
             End If
             sql = VouchersData.SelectQuery & VouchersData.JoinQuery & " where tblTwosidedData.LedgerID=" & CSTLedgerID
             sql &= " and tblVouchers.RefNo='" & vouchersID1 & "'"
-            Dim sdfo As System.Data.SqlClient.SqlDataReader = GetRecordsDR(sql, "tblVouchers.VouchersID")
+            Dim cstReader As System.Data.SqlClient.SqlDataReader = GetRecordsDR(sql, "tblVouchers.VouchersID")
             Dim tempValue As Double = 0.0
-            While sdfo.Read()
-                If sdfo.Item("LedgerId") = CSTLedgerID Then
-                    tempValue += CType(sdfo.Item("Amount"), Double)
+            While cstReader.Read()
+                If cstReader.Item("LedgerId") = CSTLedgerID Then
+                    tempValue += CType(cstReader.Item("Amount"), Double)
                 End If
             End While
             If isFormOwned Then
