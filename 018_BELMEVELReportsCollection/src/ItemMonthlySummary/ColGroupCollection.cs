@@ -21,7 +21,7 @@ namespace BELMEVEL.Reports.Collection.ItemMonthlySummary
 				s.Append(", ");
 			}
 			);
-			SYRANIA.ReportAPI.CG.TruncateStringBuilder(s);
+			SYRANIA.ReportAPI.CollectionText.TruncateStringBuilder(s);
 			// The closing parenthesis goes on last, after the separator left by the final item has
 			// been trimmed.
 			s.Append(')');

@@ -24,7 +24,7 @@ namespace BELMEVEL.Reports.Collection.ItemMonthlySummary
 			);
 			// Each item's text ends with ", ", and the truncate step before the closing
 			// parenthesis is expected to remove the last one.
-			SYRANIA.ReportAPI.CG.TruncateStringBuilder(s);
+			SYRANIA.ReportAPI.CollectionText.TruncateStringBuilder(s);
 			s.Append(')');
 			return s.ToString();
 		}

@@ -21,7 +21,7 @@ namespace BELMEVEL.Reports.Collection.MonthlyFundFlowData
 				s.Append(", ");
 			}
 			);
-			SYRANIA.ReportAPI.CG.TruncateStringBuilder(s);
+			SYRANIA.ReportAPI.CollectionText.TruncateStringBuilder(s);
 			// The closing parenthesis is appended only after the trailing separator has been dealt
 			// with.
 			s.Append(')');

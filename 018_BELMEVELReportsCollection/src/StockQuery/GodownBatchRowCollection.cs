@@ -24,7 +24,7 @@ namespace BELMEVEL.Reports.Collection.StockQuery
 			);
 			// This call runs after the loop so it can trim the separator left by the last item,
 			// and it runs before the closing parenthesis is added.
-			SYRANIA.ReportAPI.CG.TruncateStringBuilder(s);
+			SYRANIA.ReportAPI.CollectionText.TruncateStringBuilder(s);
 			s.Append(')');
 			return s.ToString();
 		}

@@ -24,7 +24,7 @@ namespace BELMEVEL.Reports.Collection.StockVouchers
 				s.Append(", ");
 			}
 			);
-			SYRANIA.ReportAPI.CG.TruncateStringBuilder(s);
+			SYRANIA.ReportAPI.CollectionText.TruncateStringBuilder(s);
 			s.Append(')');
 			return s.ToString();
 		}

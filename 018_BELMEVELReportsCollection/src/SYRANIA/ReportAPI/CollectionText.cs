@@ -5,7 +5,7 @@ namespace SYRANIA.ReportAPI
     /// <summary>
     /// Helpers for building the text form of report collections.
     /// </summary>
-    internal static class CG
+    internal static class CollectionText
     {
         /// <summary>
         /// Removes the ", " separator left after the last item, if there is one.
