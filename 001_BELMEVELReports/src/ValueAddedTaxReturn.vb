@@ -184,7 +184,7 @@ Public Class frmValueAddedTaxReturn
     ''' The order matters: Customize, then InitialiseGrid (sets the 3 columns), then FillRows
     ''' (styles row 0 of those columns).
     ''' </summary>
-    Private Sub frmNewPurcandSalesBillPending_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub frmValueAddedTaxReturn_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Customize()
         InitialiseGrid()
         FillRows()
@@ -193,10 +193,10 @@ Public Class frmValueAddedTaxReturn
         ' This method also has a Handles clause, so this line makes it run twice per scroll.
         AddHandler gcGT.LeftColChanged, AddressOf grdGT_LeftColChanged
     End Sub
-    Private Sub frmNewPurcandSalesBillPending_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub frmValueAddedTaxReturn_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         FormatGrid()
     End Sub
-    Private Sub frmNewPurcandSalesBillPending_KeyDown(ByVal eventSender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frmValueAddedTaxReturn_KeyDown(ByVal eventSender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
     End Sub
     Private Sub grdGT_LeftColChanged(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.Grid.GridRowColIndexChangedEventArgs) Handles gcGT.LeftColChanged
         ' The empty Catch discards any error from syncing the scroll position, so the grids

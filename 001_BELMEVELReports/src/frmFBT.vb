@@ -61,11 +61,11 @@ Imports BELMEVEL.ColorScheme
     ''' These three handlers have no Handles clause, so they run only if attached with AddHandler.
     ''' The same applies to grd_CellClick and grd_KeyDown.
     ''' </summary>
-    Private Sub frmNewPurcandSalesBillPending_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub frmFBT_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
     End Sub
-    Private Sub frmNewPurcandSalesBillPending_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub frmFBT_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
     End Sub
-    Private Sub frmNewPurcandSalesBillPending_KeyDown(ByVal eventSender As Object, ByVal e As KeyEventArgs)
+    Private Sub frmFBT_KeyDown(ByVal eventSender As Object, ByVal e As KeyEventArgs)
     End Sub
     Private Sub grdGT_LeftColChanged(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.Grid.GridRowColIndexChangedEventArgs) Handles grdGT.LeftColChanged
 

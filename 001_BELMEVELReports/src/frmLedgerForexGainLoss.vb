@@ -125,7 +125,7 @@ Imports Syncfusion.Windows.Forms.Grid
 
 #Region " Local Form Events "
 
-    Private Sub frmVatClassificationVouchers_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frmLedgerForexGainLoss_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
     End Sub
 #End Region

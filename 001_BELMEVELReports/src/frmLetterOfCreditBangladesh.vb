@@ -81,19 +81,19 @@ Partial Public Class frmLetterOfCreditBangladesh
     ''' <summary>
     ''' Bound by Handles MyBase.Load, so the method name plays no part.
     ''' </summary>
-    Private Sub frmNewPurcandSalesBillPending_Load(ByVal eventSender As System.Object, _
+    Private Sub frmLetterOfCreditBangladesh_Load(ByVal eventSender As System.Object, _
                        ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
     End Sub
     ''' <summary>
     ''' Bound by Handles MyBase.Resize, so it fires on every resize of this form.
     ''' </summary>
-    Private Sub frmNewPurcandSalesBillPending_Resize(ByVal eventSender As System.Object, _
+    Private Sub frmLetterOfCreditBangladesh_Resize(ByVal eventSender As System.Object, _
                             ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
 
     End Sub
 
-    Private Sub frmNewPurcandSalesBillPending_KeyDown(ByVal eventSender As System.Object, _
+    Private Sub frmLetterOfCreditBangladesh_KeyDown(ByVal eventSender As System.Object, _
                         ByVal e As System.Windows.Forms.KeyEventArgs)
 
     End Sub

@@ -37,7 +37,7 @@ Public Class frmMfgJrnlComparision
     ''' Load shows the last saved dataset from disk instead of querying. Only Refresh and Customize
     ''' call the DAL.
     ''' </summary>
-    Private Sub frmMfgJrnlVariance_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMfgJrnlComparision_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         GetData()
 

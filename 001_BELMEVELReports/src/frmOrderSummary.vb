@@ -306,21 +306,21 @@ Partial Public Class frmOrderSummary
 #Region " Subroutines which Handle changes to the Report Display ie. Zoom and Customize changes "
 
 
-#Region " Sub frmStockSummaryNew_Load "
+#Region " Sub frmOrderSummary_Load "
     ''' <summary>
     ''' Initialise first, then run the resize handler so the first layout matches the window size.
     ''' </summary>
-    Private Sub frmStockSummaryNew_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmOrderSummary_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         InitialiseGrid()
         'Report Columns are not properly displayed with extra space. So, Resize Event is called 
         'on Form Load to display the window in correct size.
-        Me.frmStockSummaryNew_Resize(Me, e)
+        Me.frmOrderSummary_Resize(Me, e)
     End Sub
 #End Region
 
-#Region " Sub frmStockSummaryNew_Resize "
+#Region " Sub frmOrderSummary_Resize "
 
-    Private Sub frmStockSummaryNew_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub frmOrderSummary_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         ResizeCtrl()
     End Sub
 
@@ -336,7 +336,7 @@ Partial Public Class frmOrderSummary
 
 #Region " keydown event of grd "
 
-    Private Sub frmStockSummaryNew_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmOrderSummary_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F10 Then
             Me.pnlGridContainer.Focus()
             Me.grd.Focus()

@@ -287,11 +287,11 @@ Public Class frmPhysicalStockWorksheet
         Next
     End Sub
 
-    Private Sub frmStockSummaryNew_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPhysicalStockWorksheet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.CustomizeView()
     End Sub
 
-    Private Sub frmStockSummaryNew_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
+    Private Sub frmPhysicalStockWorksheet_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
         Dim oGrid As GridExtensions.MyGridControl
         Dim iTotalWidth As Integer
 
@@ -322,7 +322,7 @@ Public Class frmPhysicalStockWorksheet
 
     End Sub
 
-    Private Sub frmStockSummaryNew_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frmPhysicalStockWorksheet_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
     End Sub
 

@@ -220,7 +220,7 @@ Public Class frmRatioAnalysis
     ''' <summary>
     ''' Same setup as the profit and loss form; FormLoading is left True if a step throws.
     ''' </summary>
-    Private Sub frmRatioAnalysistioAnalysis_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub frmRatioAnalysis_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         FormLoading = True
 
         EnableGridSorting(Me.grd)
@@ -242,7 +242,7 @@ Public Class frmRatioAnalysis
 
     End Sub
 
-    Private Sub frmRatioAnalysistioAnalysis_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
+    Private Sub frmRatioAnalysis_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
 
     End Sub
 

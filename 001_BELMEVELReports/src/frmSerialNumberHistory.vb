@@ -67,7 +67,7 @@ Public Class frmSerialNumberHistory
 
     End Sub
 
-    Private Sub frmVatClassificationVouchers_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSerialNumberHistory_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
         Me.grd.BorderStyle = BorderStyle.None
         Me.InitialiseGrdDet()
@@ -89,7 +89,7 @@ Public Class frmSerialNumberHistory
     End Sub
 
 
-    Private Sub frmVatClassificationVouchers_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
+    Private Sub frmSerialNumberHistory_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
 
         Me.CheckSize()
 
@@ -249,7 +249,7 @@ Public Class frmSerialNumberHistory
         Return New GridControl() {Me.grd}
     End Function
 
-    Private Sub frmVatClassificationVouchers_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frmSerialNumberHistory_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
     End Sub
 

@@ -120,11 +120,11 @@ Partial Public Class frmTCS27D
 
 #Region "Methods And Event Handlers"
 
-    Private Sub frmCst_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmTCS27D_Load(ByVal sender As Object, ByVal e As System.EventArgs)
 
     End Sub
 
-    Private Sub frmCst_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frmTCS27D_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
 
 
     End Sub

@@ -138,11 +138,11 @@ Partial Public Class frmTCSChallan
 
 #Region "Methods And Event Handlers"
 
-    Private Sub frmCst_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmTCSChallan_Load(ByVal sender As Object, ByVal e As System.EventArgs)
 
     End Sub
 
-    Private Sub frmCst_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frmTCSChallan_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
 
 
     End Sub
