@@ -121,8 +121,8 @@ Imports BELMEVEL.Reports.Pref
     End Sub
 
     Private Sub grd_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grd.KeyDown
-        ' Key code 13 is Enter. It runs the same drill-down as a double-click.
-        If e.KeyCode = 13 Then
+        ' Enter runs the same drill-down as a double-click.
+        If e.KeyCode = Keys.Enter Then
             DebugStream("AfterCalling DrillDown")
             DrillDown(grd.Row, grd.Col)
         End If
