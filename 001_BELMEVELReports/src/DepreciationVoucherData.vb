@@ -47,8 +47,7 @@ Public Class DepreciationVoucherData
     ''' </summary>
     Private Function GetDepreciationRate() As Decimal
         Try
-            Dim StrDepreciationRate As String = DatabaseLayer.DBLedger.GetRate(DisplayOptions.LedgerID)
-            Return StrDepreciationRate
+            Return DatabaseLayer.DBLedger.GetRate(DisplayOptions.LedgerID)
 
         Catch
 
@@ -77,22 +76,22 @@ Public Class DepreciationVoucherData
     End Function
 
     Private Function GetDepreciationAdditionDetails() As VoucherDetailRowCollection
-        Return FactoryDepreciation.GetVoucherRowsAddition(CInt(DisplayOptions.LedgerID))
+        Return FactoryDepreciation.GetVoucherRowsAddition(DisplayOptions.LedgerID)
 
     End Function
 
     Private Function GetDepreciationDeductionDetails() As VoucherDetailRowCollection
-        Return FactoryDepreciation.GetVoucherRowsDeduction(CInt(DisplayOptions.LedgerID))
+        Return FactoryDepreciation.GetVoucherRowsDeduction(DisplayOptions.LedgerID)
 
     End Function
 
     Private Function GetDepreciationAdditionDetailsForBillWise() As VoucherDetailRowCollection
-        Return FactoryDepreciation.GetVoucherRowsAdditionForBillWise(CInt(DisplayOptions.LedgerID))
+        Return FactoryDepreciation.GetVoucherRowsAdditionForBillWise(DisplayOptions.LedgerID)
 
     End Function
 
     Private Function GetDepreciationDeductionDetailsForBillWise() As VoucherDetailRowCollection
-        Return FactoryDepreciation.GetVoucherRowsDeductionForBillWise(CInt(DisplayOptions.LedgerID))
+        Return FactoryDepreciation.GetVoucherRowsDeductionForBillWise(DisplayOptions.LedgerID)
 
     End Function
 #End Region
