@@ -765,7 +765,7 @@ Err_Handler:
 
     Private Sub Cbo_PartyLedgerList_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Cbo_PartyLedgerList.KeyDown
 
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             ' Enter (key code 13) moves focus to the grid at row 0, column Amount + 1.
             SetFocusOnGrid(Cbo_PartyLedgerList, New EventArgs, 0, eCol.Amount + 1)
         End If
@@ -831,7 +831,7 @@ Err_Handler:
 
     Private Sub grd_CurrentCellKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grd.CurrentCellKeyDown
 
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
 
         End If
 
