@@ -232,6 +232,7 @@ namespace DORLEVIA
 			if (this.Height < MinimumPageHeight)
 				this.Height = MinimumPageHeight;
 
+			base.OnResize(e);
 			Invalidate(new Rectangle(0,0,this.Width,this.Height));
 		}
 
@@ -343,7 +344,7 @@ namespace DORLEVIA
 
 		/// <summary>
 		/// A double-click anywhere toggles collapse. A single click tests circles of radius 15
-		/// (squared 225) around (width-30, 15) for the cross and (20, 15) for the arrow, checking
+		/// (squared 225) around (width-30, 15) for the cross and (44, 15) for the arrow, checking
 		/// the cross first. A click anywhere else raises AutoArrange.
 		/// </summary>
 		protected override void OnMouseUp(MouseEventArgs e)
@@ -354,7 +355,7 @@ namespace DORLEVIA
 			else
 			{
 				bool bCross = (e.X-ClientSize.Width+MinimumPageHeight)*(e.X-ClientSize.Width+MinimumPageHeight)+(e.Y-MinimumPageHeight/2)*(e.Y-MinimumPageHeight/2)<MinimumPageHeight/2*MinimumPageHeight/2;
-				bool bArrow = (e.X-MinimumPageHeight+10)*(e.X-MinimumPageHeight+10)+(e.Y-MinimumPageHeight/2)*(e.Y-MinimumPageHeight/2)<MinimumPageHeight/2*MinimumPageHeight/2;
+				bool bArrow = (e.X-MinimumPageHeight-14)*(e.X-MinimumPageHeight-14)+(e.Y-MinimumPageHeight/2)*(e.Y-MinimumPageHeight/2)<MinimumPageHeight/2*MinimumPageHeight/2;
 				if (bCross)
 					OnRemove();
 				else if (bArrow)
@@ -371,7 +372,7 @@ namespace DORLEVIA
 		protected override void OnMouseMove(MouseEventArgs e)
 		{
 			if ( (e.X-ClientSize.Width+MinimumPageHeight)*(e.X-ClientSize.Width+MinimumPageHeight)+(e.Y-MinimumPageHeight/2)*(e.Y-MinimumPageHeight/2)<MinimumPageHeight/2*MinimumPageHeight/2 ||
-				(e.X-MinimumPageHeight+10)*(e.X-MinimumPageHeight+10)+(e.Y-MinimumPageHeight/2)*(e.Y-MinimumPageHeight/2)<MinimumPageHeight/2*MinimumPageHeight/2)
+				(e.X-MinimumPageHeight-14)*(e.X-MinimumPageHeight-14)+(e.Y-MinimumPageHeight/2)*(e.Y-MinimumPageHeight/2)<MinimumPageHeight/2*MinimumPageHeight/2)
 				Cursor = Cursors.Hand;
 			else
 				Cursor = Cursors.SizeAll;
@@ -413,15 +414,15 @@ namespace CustomControls
 		}
 
 		/// <summary>
-		/// The outline runs from (-1,-1) to (Width, Height). A 100x50 panel gives corners (-1,-1)
-		/// and (100,50).
+		/// The outline runs from (0,0) to (Width-1, Height-1). A 100x50 panel gives corners (0,0)
+		/// and (99,49).
 		/// </summary>
 		protected override void OnPaintBackground(PaintEventArgs pevent)
 		{
 			base.OnPaintBackground (pevent);
 
-			Point BaseCorner = Point.Add(System.Drawing.Point.Empty, new Size(-1,-1));
-			Size Extent = Size.Add(this.Size,new Size(1,1)); 
+			Point BaseCorner = Point.Add(System.Drawing.Point.Empty, new Size(0,0));
+			Size Extent = Size.Add(this.Size,new Size(-1,-1)); 
 			pevent.Graphics.DrawLines (PenBorder,new Point[]{ BaseCorner, Point.Add(BaseCorner, new Size (Extent.Width, 0)), Point.Add(BaseCorner, Extent), Point.Add(BaseCorner, new Size (0, Extent.Height)), BaseCorner});
 		}
 	}
