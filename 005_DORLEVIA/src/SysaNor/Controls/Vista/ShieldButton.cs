@@ -9,7 +9,7 @@ namespace SysaNor.Controls.Vista
 
 		public ShieldButton()
 		{
-			this.FlatStyle = FlatStyle.Flat;
+			this.FlatStyle = FlatStyle.System;
 		}
 
 		/// <summary>
@@ -37,6 +37,7 @@ namespace SysaNor.Controls.Vista
 			set
 			{
 				this.showShield = value;
+				Global.SetShield(this, value);
 			}
 		}
 	}
