@@ -53,7 +53,7 @@ namespace GridExtensions
 			return (GridDateStyleProperties) style.CustomStyleProperties.GetCustomProperty(Default.Key);
 		}
 
-		public GridDateStyleProperties(GridStyleInfo style) : base(style, Default.Key)
+		public GridDateStyleProperties(GridStyleInfo style) : base(style, Default == null ? null : Default.Key)
 		{
 		}
 		
