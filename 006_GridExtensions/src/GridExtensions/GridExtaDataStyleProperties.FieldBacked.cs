@@ -37,7 +37,7 @@ namespace GridExtensions
 			return (GridExtaDataStyleProperties) style.CustomStyleProperties.GetCustomProperty(Default.Key);
 		}
 
-		public GridExtaDataStyleProperties(GridStyleInfo style) : base(style, Default.Key)
+		public GridExtaDataStyleProperties(GridStyleInfo style) : base(style, m_Default != null ? Default.Key : typeof(GridExtaDataStyleProperties))
 		{
 		}
 		
