@@ -47,7 +47,7 @@ namespace GridExtensions
 		{
 		}
 		
-		public GridQuantityStyleProperties() : this(null)
+		public GridQuantityStyleProperties() : base()
 		{
 		}
 
