@@ -33,7 +33,7 @@ namespace GridExtensions
 			return (MyCustomStyleProperties) style.CustomStyleProperties.GetCustomProperty(Default.Key);
 		}
 
-		public MyCustomStyleProperties(GridStyleInfo style) : base(style, Default.Key)
+		public MyCustomStyleProperties(GridStyleInfo style) : base(style, m_Default == null ? null : m_Default.Key)
 		{
 		}
 		
