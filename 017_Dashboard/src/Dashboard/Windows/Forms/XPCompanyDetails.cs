@@ -125,13 +125,13 @@ namespace Dashboard.Windows.Forms
 		}
 
 		/// <summary>
-		/// Sets the control height to the expanded height, or to the title height when none is known.
+		/// Sets the control height to the expanded height when expanded and known, otherwise to the title height.
 		/// </summary>
 		protected void Autosize( )
 		{
 			//Calculations simplified a great deal
 
-			if ( this.expandedHeight > 0 )
+			if ( this.ExpandedState && this.expandedHeight > 0 )
 				this.Size = new Size(this.Width, this.expandedHeight);
 			else
 				this.Size = new Size(this.Width, this.CalculateHeight());
