@@ -288,6 +288,8 @@ namespace Dashboard.Windows.Forms
 			}
 			set
 			{
+				if ( expandedState && !value )
+					expandedHeight = ClientRectangle.Height;
 				expandedState = value;
 			}
 		}
