@@ -114,10 +114,8 @@ namespace BELMEVEL.Reports.Collection.BalanceSheet
                                 }
                                 mMainMsg = mMainMsg + msg[cnt];
                             }
-                            // name has only two entries, so name[cnt] is read only while cnt is 0
-                            // or 1; a non-null msg at index 2 or above would throw
-                            // IndexOutOfRangeException. That happens once mRight or mNettFlow is
-                            // non-null and produces text.
+                            // Each section's name array has an entry for every msg slot that can
+                            // be set by the time that section runs, so name[cnt] stays in range.
                             mMainMsg = mMainMsg + ",---" + name[cnt];
                         }
                     }
@@ -165,6 +163,7 @@ namespace BELMEVEL.Reports.Collection.BalanceSheet
                     string[] name = {
                                         ""
                                         ,"| BalanceSheet.mRight |"
+                                        ,""
                                     };
                     for (int cnt = 0; cnt <= msg.Length - 1; cnt++)
                     {
@@ -197,6 +196,8 @@ namespace BELMEVEL.Reports.Collection.BalanceSheet
                     string[] name = {
                                         ""
                                         ,"| BalanceSheet.mNettFlow |"
+                                        ,""
+                                        ,""
                                     };
                     for (int cnt = 0; cnt <= msg.Length - 1; cnt++)
                     {
