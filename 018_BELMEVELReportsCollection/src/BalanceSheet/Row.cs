@@ -81,7 +81,7 @@ namespace BELMEVEL.Reports.Collection.BalanceSheet
             return base.ToString();
         }
         /// <summary>
-        /// Returns 1 when obj is not an IRow, or when Amount or Percentage differ. Only when both
+        /// Returns 1 when obj is not an IRow; otherwise orders by Amount, then Percentage. Only when both
         /// match does Name ordering decide, so sorting mainly groups equal figures together.
         /// </summary>
         public int CompareTo(object obj)
@@ -89,9 +89,9 @@ namespace BELMEVEL.Reports.Collection.BalanceSheet
             if (!(obj is IRow))
                 return 1;
             if (this.Amount != ((IRow)obj).Amount)
-                return 1;
+                return this.Amount.CompareTo(((IRow)obj).Amount);
             if (this.Percentage != ((IRow)obj).Percentage)
-                return 1;
+                return this.Percentage.CompareTo(((IRow)obj).Percentage);
             // Name must be non-null on this row; a null Name here throws NullReferenceException.
             return this.Name.CompareTo(((IRow)obj).Name);
         }
