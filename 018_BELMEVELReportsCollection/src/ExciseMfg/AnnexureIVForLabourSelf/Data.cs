@@ -65,9 +65,9 @@ namespace BELMEVEL.Reports.Collection.ExciseMfg.AnnexureIVForLabourSelf
         public override string ToString()
         {
             StringBuilder s = new StringBuilder();
-            // The foreach throws if ItemRows is null; each item is cast to IData, so a row of
-            // another type throws InvalidCastException.
-            foreach (IData item in ItemRows)
+            // The foreach throws if ItemRows is null; each item is taken as an object, whatever
+            // its row type.
+            foreach (object item in ItemRows)
             {
                 s.Append(item.ToString());
             }
