@@ -240,7 +240,17 @@ namespace BELMEVEL.Reports.Collection.ExciseMfg.RG23CPARTII
 
             XmlSerializer serializer = new XmlSerializer(this.GetType());
 
-            serializer.Serialize(stream, this);
+            // The rows are written one by one below, so they are kept out of the header XML.
+            RowCollection rows = this.mItemRows;
+            this.mItemRows = null;
+            try
+            {
+                serializer.Serialize(stream, this);
+            }
+            finally
+            {
+                this.mItemRows = rows;
+            }
 
             StringBuilder s = new StringBuilder();
 
