@@ -496,16 +496,15 @@ namespace BELMEVEL.Reports.Collection.LetterOfCredit
 			return String.Format("Row(LcAmount={0}; TotalIndentValue={1})", LcAmount, TotalIndentValue);
 			}
 		/// <summary>
-		/// Returns 0 only when obj is this very instance (the != here is a reference comparison,
-		/// since Row does not overload it). Any other object gives -1, including null, an object of
-		/// another type, or a Row whose fields are all equal. It never returns 1. So a sort over
-		/// Rows keeps no field-based order, and the result depends on which operand is compared
-		/// against which. Make any change here with every sort or lookup that uses IComparable in
-		/// mind.
+		/// Returns 0 when obj is this very instance (the != here is a reference comparison,
+		/// since Row does not overload it) or any other Row. Any other object gives -1, including
+		/// null or an object of another type. It never returns 1. So a sort over Rows keeps no
+		/// field-based order, and all Rows rank as equal. Make any change here with every sort or
+		/// lookup that uses IComparable in mind.
 		/// </summary>
 		public int CompareTo(object obj)
 		{
-			if (this != obj)
+			if (this != obj && !(obj is Row))
 				return -1;
 			return 0;
 		}
