@@ -30,10 +30,10 @@ namespace BELMEVEL.Reports.Collection.MonthlyFundFlowData
 
 		#region Constructor
 		/// <summary>
-		/// The name argument is not stored here; columnName is set only through its own property.
+		/// The name argument is stored as columnName, which can also be set through its own property.
 		/// </summary>
 		[MethodImpl(MethodImplOptions.NoInlining)]
-		public Column(string name) {}
+		public Column(string name) { mcolumnName = name; }
 
         #endregion
 
