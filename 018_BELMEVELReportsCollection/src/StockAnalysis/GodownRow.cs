@@ -78,7 +78,17 @@ namespace BELMEVEL.Reports.Collection.StockAnalysis
 
         public int CompareTo(object obj)
         {
-            return -1;
+            GodownRow other = obj as GodownRow;
+            if (other == null)
+                return 1;
+            int result = string.Compare(mGodown, other.mGodown, StringComparison.Ordinal);
+            if (result == 0)
+                result = string.Compare(mBatch, other.mBatch, StringComparison.Ordinal);
+            if (result == 0)
+                result = string.Compare(mSymbol, other.mSymbol, StringComparison.Ordinal);
+            if (result == 0)
+                result = mID.CompareTo(other.mID);
+            return result;
         }
         #endregion
     }
