@@ -57,7 +57,7 @@ namespace BELMEVEL.Reports.Collection.VoucherExtact
             return base.ToString();
         }
         /// <summary>
-        /// Returns 1 for a non-IRow, or when either credit or debit differs. Names are compared
+        /// Returns 1 for a non-IRow; otherwise orders by credit, then by debit. Names are compared
         /// only when both amounts match, so rows with equal amounts order by name.
         /// </summary>
         public int CompareTo(object obj)
@@ -65,9 +65,9 @@ namespace BELMEVEL.Reports.Collection.VoucherExtact
             if (!(obj is IRow))
                 return 1;
             if (this.CrAmount != ((IRow)obj).CrAmount)
-                return 1;
+                return this.CrAmount.CompareTo(((IRow)obj).CrAmount);
             if (this.DrAmount != ((IRow)obj).DrAmount)
-                return 1;
+                return this.DrAmount.CompareTo(((IRow)obj).DrAmount);
             // A null Name on this row throws here. A null Name on the other row sorts before this
             // one.
             return this.Name.CompareTo(((IRow)obj).Name);
