@@ -27,6 +27,10 @@ namespace Alletec.UI {
 		/// </summary>
 		[MethodImpl(MethodImplOptions.NoInlining)]
 		protected override void Dispose( bool disposing ) {
+			if( disposing && components != null ) {
+				components.Dispose();
+			}
+			base.Dispose( disposing );
 		}
 		#endregion
 	
@@ -73,12 +77,15 @@ namespace Alletec.UI {
 		/// </summary>
 		[MethodImpl(MethodImplOptions.NoInlining)]
 		public override void Refresh() {
+			Rebuild();
+			base.Refresh();
 		}
 		[MethodImpl(MethodImplOptions.NoInlining)]
 		protected override void OnDropDown(EventArgs e) {
 		}
 		[MethodImpl(MethodImplOptions.NoInlining)]
 		protected override void OnSelectedIndexChanged(EventArgs e) {
+			base.OnSelectedIndexChanged(e);
 		}
 		/// <summary>
 		/// e.Index is -1 when no item is being drawn, so check it before indexing Items.
