@@ -28,6 +28,7 @@ namespace BELMEVEL.UI
         private int m_buttonHeight;
         private ComboBoxPanel m_clientPanel;
         private bool m_dirtyText;
+        private bool m_inSetSelection;
         private string[] m_displayMembers;
         private MultiLineComboDropDown m_dropDown;
         private bool m_dropDownIsOpen;
@@ -500,6 +501,11 @@ namespace BELMEVEL.UI
                 for (int i = 0; i < 3; i++)
                 {
                     string displayMemberText = this.GetDisplayMemberText(i, this.DropDown.Items[e.Index]);
+                    if (((displayMemberText == null) || (displayMemberText.Length <= 0)) && (i < this.m_numDisplayLines))
+                    {
+                        string[] itemLines = this.DropDown.Items[e.Index].ToString().Split(new string[] { "\r\n", "\r", "\n" }, StringSplitOptions.None);
+                        displayMemberText = (itemLines.Length > i) ? itemLines[i] : null;
+                    }
                     SolidBrush brush = new SolidBrush(this.ForeColor);
                     if ((e.State & DrawItemState.Selected) == DrawItemState.Selected)
                     {
@@ -613,7 +619,7 @@ namespace BELMEVEL.UI
         /// </summary>
         private void OnEdit_TextChanged(object sender, EventArgs e)
         {
-            if ((this.m_edit != null) && !this.m_edit.Focused)
+            if ((this.m_edit != null) && !this.m_edit.Focused && !this.m_inSetSelection)
             {
                 SelectedIndex = this.DropDown.FindStringExact(this.m_edit.Text);
                 OnSelectedIndexChanged(EventArgs.Empty);
@@ -1133,6 +1139,7 @@ namespace BELMEVEL.UI
         {
             if (!this.m_dirtyText && (this.Items.Count != 0) && (this.SelectedIndex != -1))
             {
+                this.m_inSetSelection = true;
                 for (int i = 0; i < this.m_numDisplayLines; i++)
                 {
                     if (i > 0)
@@ -1165,6 +1172,7 @@ namespace BELMEVEL.UI
                     }
                     this.m_dirtyText = false;
                 }
+                this.m_inSetSelection = false;
             }
             this.SetEditPanelVisibility();
         }
@@ -1470,6 +1478,7 @@ namespace BELMEVEL.UI
                     this.DropDown.Items.Clear();
                     this.m_dirtyText = true;
                     this.m_edit.Text = string.Empty;
+                    this.m_dirtyText = false;
                 }
                 else
                 {
@@ -1504,6 +1513,7 @@ namespace BELMEVEL.UI
                         this.SetSelection();
                     }
                     this.SetEditPanelVisibility();
+                    this.m_dirtyText = false;
                     base.Invalidate();
                 }
             }
