@@ -37,7 +37,7 @@ namespace Landevel.UI
         protected override void OnValidating(CancelEventArgs e)
         {
             if (mProperCase)
-                this.Text = PersonalKnowledgeManager.ConvertToProperCase(this.Text, true).Trim();
+                base.Text = PersonalKnowledgeManager.ConvertToProperCase(this.Text, true).Trim();
             base.OnValidating(e);
         }
 
@@ -56,8 +56,8 @@ namespace Landevel.UI
             if (!mFilterKeyStokes)
                 return false;
 
-            // Both Ctrl+C and Ctrl+V rewrite the clipboard. Only Ctrl+V also replaces Text.
-            if (keyData == (Keys.Control | Keys.C) || keyData == (Keys.Control | Keys.V))
+            // Ctrl+V rewrites the clipboard and replaces Text. Ctrl+C goes to base processing.
+            if (keyData == (Keys.Control | Keys.V))
             {
                 System.Windows.Forms.DataObject data = new System.Windows.Forms.DataObject();
                 data.SetData(DataFormats.UnicodeText, ValidText(Clipboard.GetText()));
