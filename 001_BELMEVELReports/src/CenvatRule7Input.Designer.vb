@@ -5,6 +5,9 @@ Partial Class CenvatRule7Input
     'XtraReport overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
         MyBase.Dispose(disposing)
     End Sub
 
@@ -272,6 +275,7 @@ Partial Class CenvatRule7Input
         '
         'ReportHeader
         '
+        Me.ReportHeader.Controls.AddRange(New DevExpress.XtraReports.UI.XRControl() {Me.XrLabel1, Me.XrLabel2, Me.XrLblToDate, Me.XrLblFromDate, Me.XrLabel4, Me.XrLabel3})
         Me.ReportHeader.HeightF = 95.20959!
         Me.ReportHeader.Name = "ReportHeader"
         '
