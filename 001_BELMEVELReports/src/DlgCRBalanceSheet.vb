@@ -41,10 +41,10 @@ Partial Public Class DlgCRBalanceSheet
     Public Sub UpdateControls(ByVal prop As Object) Implements IReportCustomizeDialog.UpdateControls
         DisplayOptions = CType(prop, ParamBalanceSheet)
         'Code to update modal properties
-        chkPercent.Checked = DisplayOptions.ShowPercent
-        ' Assigning chkVertical can raise CheckedChanged, which copies its state into chkPercent
-        ' after the line above has set it.
+        ' Assigning chkVertical can raise CheckedChanged, which copies its state into chkPercent,
+        ' so chkPercent is set after it.
         chkVertical.Checked = DisplayOptions.ShowVertical
+        chkPercent.Checked = DisplayOptions.ShowPercent
         chkDetailed.Checked = DisplayOptions.Detailed
         chkAsLiability.Checked = DisplayOptions.ShowAsLiability
         ' Fills the valuation list before its index is set below; when the Load event fires the
@@ -83,6 +83,7 @@ Partial Public Class DlgCRBalanceSheet
     '<PURPOSE>   Method to fill the valuation combo
     '**********
     Private Sub FillValuationType()
+        If cboValuation.Properties.Items.Count > 0 Then Exit Sub
         Dim sValType() As String = New String() {}
 
         ReDim sValType(1)
