@@ -44,7 +44,7 @@ Imports SmartListFactory = BELMEVEL.DesktopSmartListFactory
         EnableDisableTabs()
     End Sub
 
-    Private Sub frmCustomize_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmCustomize_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         UpdateControls(DisplayOptions)
         FillFormType()
     End Sub
