@@ -285,7 +285,7 @@ Imports BELMEVEL.UI.Controls
             ChkColumnarRegister.Checked = False
             ChkColumnarRegister.Enabled = False
         Else
-            ChkColumnarRegister.Enabled = True
+            ChkColumnarRegister.Enabled = Not ChkInventory.Checked
         End If
     End Sub
 
@@ -297,7 +297,7 @@ Imports BELMEVEL.UI.Controls
             ChkColumnarRegister.Checked = False
             ChkColumnarRegister.Enabled = False
         Else
-            ChkColumnarRegister.Enabled = True
+            ChkColumnarRegister.Enabled = Not ChkDetailed.Checked
         End If
     End Sub
 #End Region
