@@ -27,6 +27,8 @@ Imports BELMEVEL.UI.Controls
 
     Public Sub New(ByVal prop As ParamFBT, ByVal strWindowID As String, Optional ByVal bFontTab As Boolean = True, Optional ByVal bChartTab As Boolean = True, Optional ByVal bDateTab As Boolean = True, Optional ByVal eTab As eTabIndex = eTabIndex.FONT, Optional ByVal iUserTabIndex As Integer = 0, Optional ByVal selectControl As Object = Nothing)
         InitializeComponent()
+        DisplayOptions = prop
+        sWindowID = strWindowID
     End Sub
 
 #End Region
