@@ -34,6 +34,7 @@ Imports WCLcs.clsGrid
 		If TypeOf prop Is ParamStockSummary Then
 			Dim param As ParamStockSummary = CType(prop, ParamStockSummary)
 
+			XpCheckBox1.Checked = BaseUtilities.IsOn(param.IsAllItems)
 			chkShowQty.Checked = BaseUtilities.IsOn(param.IsShowQty)
 			chkExpandAllLevels.Checked = BaseUtilities.IsOn(param.IsExpand)
 			cboAppStkItemName.SelectedValue = param.AppearanceOfStockItemNames
