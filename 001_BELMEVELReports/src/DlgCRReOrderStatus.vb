@@ -76,7 +76,7 @@ Public Class DlgCRReOrderStatus
     End Function
 
     Function GetReportWindowID() As String Implements IReportCustomizeDialog.GetReportWindowID
-        Return "frmRRStockTotal"
+        Return sWindowID
     End Function
 
 
