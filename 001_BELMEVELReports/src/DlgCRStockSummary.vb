@@ -137,8 +137,11 @@ Imports BELMEVEL.ReportService
                 .ShowAsConsumption.ShowAs = Me.chkConsumption.CheckState
 
                 ' These texts must match the items added in FillValuationType exactly. Only
-                ' the matching flag is set to True. No flag is set to False here, and
-                ' TEXT_NONE changes none of them.
+                ' the matching flag is set to True. All flags are cleared first, so
+                ' TEXT_NONE leaves none of them set.
+                .FIFO.Cost = False
+                .LIFOAvg.Cost = False
+                .LastIFOPeriodic.Cost = False
                 If cboValuation.Text = "FIFO Cost" Then
                     .FIFO.Cost = True
                 ElseIf cboValuation.Text = "LifoAvg Cost" Then
