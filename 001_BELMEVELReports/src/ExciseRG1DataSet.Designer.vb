@@ -770,7 +770,7 @@ Public Class ExciseRG1DataSet
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
-            MyBase.New(CType(Nothing,Global.System.Data.DataRowBuilder))
+            MyBase.New(rb)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
@@ -1153,7 +1153,7 @@ Public Class ExciseRG1DataSet
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
-            MyBase.New(CType(Nothing,Global.System.Data.DataRowBuilder))
+            MyBase.New(rb)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
