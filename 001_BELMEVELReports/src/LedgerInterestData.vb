@@ -71,7 +71,7 @@ Imports BELMEVEL.Reports.ReportUtil
                                                 " tblLedger ON InterestCalculation.LEDGERID = tblLedger.LEDGERID INNER JOIN" & _
                                                 " tblvoucher ON   InterestCalculation.VoucherID = tblvoucher.VoucherID INNER JOIN " & _
                                                 "tblCurrency ON InterestCalculation.sCurrency=tblCurrency.sCurrency WHERE " & _
-                                           " InterestCalculation.dtVoucherDate <=" & mstrDateFunction & "('" & CurrentApp.BooksBeginFrom.ToString & "') AND " & _
+                                           " InterestCalculation.dtVoucherDate <=" & mstrDateFunction & "('" & CurrentApp.BooksBeginFrom.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "') AND " & _
                                            "InterestCalculation.LedgerID=" & CInt(Me.DisplayOptions.LedgerName) & _
                                             ") AS TAB " & _
                                              "ORDER BY  TAB.LEDGERID ASC, TAB.dtVoucherDate asc"
@@ -100,8 +100,8 @@ Imports BELMEVEL.Reports.ReportUtil
             dElevenMonth = CalculateInterestByCalendarMonth(CDec(Me.DisplayOptions.IRateOfInterest) / 100, xValue, ConvertDate(datVoucherDate.AddMonths(1)), ConvertDate(datVoucherDate.AddMonths(12)))
 
             ' Twelve-month window: from the voucher date through the day before the
-            ' thirteen-month anniversary.
-            dTwelveMonth = CalculateInterestByCalendarMonth(CDec(Me.DisplayOptions.IRateOfInterest) / 100, xValue, ConvertDate(datVoucherDate.AddMonths(0)), ConvertDate(datVoucherDate.AddMonths(13).AddDays(-1)))
+            ' twelve-month anniversary.
+            dTwelveMonth = CalculateInterestByCalendarMonth(CDec(Me.DisplayOptions.IRateOfInterest) / 100, xValue, ConvertDate(datVoucherDate.AddMonths(0)), ConvertDate(datVoucherDate.AddMonths(12).AddDays(-1)))
 
             ' Thirteen-month window: from one month before the voucher date through the day
             ' before the twelve-month anniversary.
