@@ -231,7 +231,7 @@ Imports dic = System.Data
 
         dtTemp = Options.PeriodStartDate
 
-        While dtTemp < Options.PeriodEndDate
+        While dtTemp <= Options.PeriodEndDate
             ' Row is ByRef and FillWeekData assigns a new row each time, so every week adds a
             ' distinct object.
             cOpBal = FillWeekData(iAmountCol, dtTemp, dtTempEndDt, cOpBal, cTempStockValue, Row)
