@@ -61,10 +61,10 @@ Partial Public Class frmPrintPreview
 
 
         AddHandler pd.Done, AddressOf PreviewGenerated
-        'create delegate to handle asynchronous printing
+        'create delegate to handle printing
         Dim printingInThread As PrintDelegate = AddressOf PrintInBackground
-        'begin asynchronous print
-        printingInThread.BeginInvoke(Nothing, Nothing)
+        'run the print on the UI thread
+        printingInThread.Invoke()
     End Sub
 
     Private Sub PrintInBackground()
@@ -89,11 +89,11 @@ Partial Public Class frmPrintPreview
         Dim frm As New frmPrintConfigAtLoc()
         ' The dialog's margins are copied into Settings before the config form opens, whether or
         ' not the user then presses OK. Values are in hundredths of an inch.
-        Me.Settings.TopMargin = Me.pageSetupDialog1.PageSettings.PrinterSettings.DefaultPageSettings.Margins.Top
+        Me.Settings.TopMargin = Me.pageSetupDialog1.PageSettings.Margins.Top
 
-        Me.Settings.BottomMargin = Me.pageSetupDialog1.PageSettings.PrinterSettings.DefaultPageSettings.Margins.Bottom
-        Me.Settings.RightMargin = Me.pageSetupDialog1.PageSettings.PrinterSettings.DefaultPageSettings.Margins.Right
-        Me.Settings.LeftMargin = Me.pageSetupDialog1.PageSettings.PrinterSettings.DefaultPageSettings.Margins.Left
+        Me.Settings.BottomMargin = Me.pageSetupDialog1.PageSettings.Margins.Bottom
+        Me.Settings.RightMargin = Me.pageSetupDialog1.PageSettings.Margins.Right
+        Me.Settings.LeftMargin = Me.pageSetupDialog1.PageSettings.Margins.Left
 
 
         frm.LoadSettings(Settings)
@@ -167,9 +167,13 @@ Partial Public Class frmPrintPreview
         End If
         Dim value As String = Me.bbiZoom.EditValue.ToString
         value = value.Replace("%", "")
-        ' "75%" becomes "75", then 0.75. CInt rounds "12.5" to 12 and throws on text that is not a
-        ' number.
-        Me.ppvPrintPreviewControl1.Zoom = CInt(value) / 100
+        ' "75%" becomes "75", then 0.75. CInt rounds "12.5" to 12; text that is not a
+        ' number is ignored.
+        Dim zoomValue As Double
+        If Not Double.TryParse(value, zoomValue) Then
+            Exit Sub
+        End If
+        Me.ppvPrintPreviewControl1.Zoom = CInt(zoomValue) / 100
     End Sub
 
     Private Sub PopupControlContainer1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
