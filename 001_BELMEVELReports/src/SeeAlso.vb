@@ -12,13 +12,14 @@ Imports DRADEREL
 
         Dim sql As String = "SELECT Narration FROM tblNarration WHERE Voucherno='" & Replace(WID, "'", "''") & "'"
         Dim irc As Integer = GetRecordCount(sql)
-        Dim sd As System.Data.SqlClient.SqlDataReader = GetRecordsDR(sql)
+        Using sd As System.Data.SqlClient.SqlDataReader = GetRecordsDR(sql)
         While sd.Read()
             Dim narration As String = sd.Item("Narration")
             sd.Close()
             Return narration
         End While
         sd.Close()
+        End Using
         Return ""
 
     End Function
@@ -27,7 +28,7 @@ Imports DRADEREL
 
         Dim sql As String = "SELECT * FROM tblNarration WHERE voucherno='" & Replace(WID, "'", "''") & "'"
         Dim irc As Integer = GetRecordCount(sql)
-        Dim sd As System.Data.SqlClient.SqlDataReader = GetRecordsDR(sql)
+        Using sd As System.Data.SqlClient.SqlDataReader = GetRecordsDR(sql)
         While sd.Read()
             Dim doc As New System.Xml.XmlDocument
             doc.XmlResolver = Nothing
@@ -36,6 +37,7 @@ Imports DRADEREL
             Return doc
         End While
         sd.Close()
+        End Using
         Return New System.Xml.XmlDocument
 
     End Function
