@@ -158,8 +158,9 @@ Partial Class StockLedgerForCaptiveUse
         '
         'ReportFooter
         '
-        Me.ReportFooter.Controls.AddRange(New DevExpress.XtraReports.UI.XRControl() {Me.XrLabel2})
+        Me.ReportFooter.Controls.AddRange(New DevExpress.XtraReports.UI.XRControl() {Me.XrLabel2, Me.XrLabel5, Me.XrLine1})
         Me.ReportFooter.Dpi = 100.0!
+        Me.ReportFooter.Height = 167
         Me.ReportFooter.Name = "ReportFooter"
         '
         'XrLabel2
@@ -605,8 +606,9 @@ Partial Class StockLedgerForCaptiveUse
         '
         Me.Bands.AddRange(New DevExpress.XtraReports.UI.Band() {Me.Detail, Me.ReportHeader, Me.ReportFooter, Me.PageHeader})
         Me.Margins = New System.Drawing.Printing.Margins(0, 0, 50, 100)
-        Me.PageHeight = 827
-        Me.PageWidth = 1169
+        Me.Landscape = True
+        Me.PageHeight = 1169
+        Me.PageWidth = 1654
         Me.PaperKind = System.Drawing.Printing.PaperKind.A3
         Me.StyleSheet.AddRange(New DevExpress.XtraReports.UI.XRControlStyle() {Me.ReportTitle, Me.FieldBold, Me.Field, Me.Field8, Me.Field8Bold})
         Me.Watermark.ImageTiling = False

@@ -33,6 +33,7 @@ namespace DevExpress.XtraReports.UI
         public bool CanPublish { get; set; }
         public int PageWidth { get; set; }
         public int PageHeight { get; set; }
+        public bool Landscape { get; set; }
         public PaperKind PaperKind { get; set; }
         public string Version { get; set; }
         public object DataSource { get; set; }
