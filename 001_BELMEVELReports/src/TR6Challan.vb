@@ -82,7 +82,8 @@ End Class
 #End Region
 
     Public Overrides Sub Reset()
-
+        MyBase.Reset()
+        mWindowID = Nothing
     End Sub
 End Class
 #End Region
