@@ -74,6 +74,10 @@ Partial Public Class frmAnnexure1
 
     'Form overrides dispose to clean up the component list.
     Protected Overrides Sub Dispose(ByVal Disposing As Boolean)
+        If Disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(Disposing)
     End Sub
 
     'Required by the Windows Form Designer
