@@ -95,6 +95,12 @@ Partial Public Class frmAnnexure2
 
     'Form overrides dispose to clean up the component list.
     Protected Overrides Sub Dispose(ByVal Disposing As Boolean)
+        If Disposing Then
+            If Not components Is Nothing Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(Disposing)
     End Sub
     Public ToolTip1 As System.Windows.Forms.ToolTip
 
