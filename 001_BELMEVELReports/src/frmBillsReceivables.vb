@@ -255,7 +255,9 @@ Partial Public Class frmBillsReceivables
     Private Function GetGroupOrLedgerName() As String
         If Me.DisplayOptions.sLedgerId = "" Then Return ""
         gRsetLedger.Open("Select Name from mstLedger where LedId=" & CInt(Me.DisplayOptions.sLedgerId), gMainConn)
-        Return gRsetLedger.Fields("Name").Value
+        Dim sName As String = gRsetLedger.Fields("Name").Value
+        gRsetLedger.Close()
+        Return sName
     End Function
 
     Private Function ConvertDate(ByVal dateToConvert As Date) As Date
@@ -309,9 +311,11 @@ Partial Public Class frmBillsReceivables
                 , ADODB.CursorTypeEnum.adOpenStatic)
 
         If rs.Fields("BillWise").Value = False Then
+            rs.Close()
             rs = Nothing
             TestForBillwiseOn = True
         Else
+            rs.Close()
             rs = Nothing
             TestForBillwiseOn = False
         End If
