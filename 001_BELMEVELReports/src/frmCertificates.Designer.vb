@@ -203,6 +203,7 @@ Partial Class frmCertificates
 		Me.Label101.SetIndex(_Label1_1, CType(1, Short))
 		Me.Label101.SetIndex(_Label1_0, CType(0, Short))
 		CType(Me.Label101, System.ComponentModel.ISupportInitialize).EndInit()
+		Me.ResumeLayout(False)
 	End Sub
 #End Region 
 End Class
