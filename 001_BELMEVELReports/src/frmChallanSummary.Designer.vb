@@ -45,6 +45,7 @@ Partial Class frmChallanSummary
 		Me.Panel1.Controls.Add(Grd)
 		Me.Panel1.ResumeLayout(False)
 		CType(Me.Grd, System.ComponentModel.ISupportInitialize).EndInit()
+		Me.ResumeLayout(False)
 	End Sub
 #End Region 
 End Class
