@@ -252,7 +252,8 @@ Partial Public Class frmColumnarRegister
                         Next rowIndex
                     Next colIndex
                 End If
-            Catch
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
                 Return
             Finally
                 SetCursor(enumCursor.default_, Me)
