@@ -70,14 +70,14 @@ Partial Public Class frmJobWorkAnalysis
     Public Overloads Sub SetParam(Optional ByVal fileName As String = "") Implements IReportForm.SetParam
         If DisplayOptions Is Nothing Then DisplayOptions = New ParamJobWorkAnalysis With {.StartDate = New Date(Today.Year, 1, 1), .EndDate = Today}
 
-        ' Uniqueness is checked only when all three groups are chosen. If any group is NONE, the
-        ' other two are not compared.
+        ' Uniqueness is checked between every pair of chosen groups. A group that is NONE is
+        ' not compared.
         If DisplayOptions.Group1Order <> eColumn.NONE _
-        AndAlso DisplayOptions.Group2Order <> eColumn.NONE _
-        AndAlso DisplayOptions.Group3Order <> eColumn.NONE Then
-            If DisplayOptions.Group2Order = DisplayOptions.Group1Order _
-            OrElse DisplayOptions.Group2Order = DisplayOptions.Group3Order _
-            OrElse DisplayOptions.Group1Order = DisplayOptions.Group3Order Then
+        OrElse DisplayOptions.Group2Order <> eColumn.NONE _
+        OrElse DisplayOptions.Group3Order <> eColumn.NONE Then
+            If (DisplayOptions.Group2Order <> eColumn.NONE AndAlso DisplayOptions.Group2Order = DisplayOptions.Group1Order) _
+            OrElse (DisplayOptions.Group2Order <> eColumn.NONE AndAlso DisplayOptions.Group2Order = DisplayOptions.Group3Order) _
+            OrElse (DisplayOptions.Group1Order <> eColumn.NONE AndAlso DisplayOptions.Group1Order = DisplayOptions.Group3Order) Then
                 MessageBox.Show("Choose Unique Groups.", "Grouping", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 ' Returns before the merge data is cleared or the worker is started, so the last
                 ' result stays on screen.
@@ -108,6 +108,7 @@ Partial Public Class frmJobWorkAnalysis
         Dim dlg As New frmJobWorkAnalysis_Customize(DisplayOptions)
 
         dlg.ShowDialog()
+        dlg.Dispose()
 
 
     End Sub
@@ -153,7 +154,7 @@ Partial Public Class frmJobWorkAnalysis
                     grd.Item(rowIndex, nameCol).CellValue = indent
                 End If
 
-                grd.Item(rowIndex, nameCol).CellValue = Categoriesrow.Attributes("Name").ToString()
+                grd.Item(rowIndex, nameCol).CellValue = Space(indent) & Categoriesrow.Attributes("Name").ToString()
                 rowIndex = rowIndex + 1
                 level = level + 1
                 FillXmlMergeData(Categoriesrow.Rows, rowIndex, nameCol, level)
@@ -342,7 +343,7 @@ Partial Public Class frmJobWorkAnalysis
 
             ' The total block goes one column past arrColumnRange(0).ColumnCount + 1, as read in
             ' the last loop pass.
-            .Item(topHeaderRow1, iTotalColumn + 1).CellValue = merge.Columns(0).Caption
+            .Item(topHeaderRow, iTotalColumn + 1).CellValue = merge.Columns(0).Caption
             .Item(bottomHeaderRow1, iTotalColumn + 1).CellValue = merge.Columns(0)(0).Caption
 
             .Item(bottomHeaderRow2, iTotalColumn + 1).CellValue = "BasisofIncentive"
