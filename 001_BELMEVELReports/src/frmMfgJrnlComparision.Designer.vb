@@ -67,8 +67,8 @@ Partial Class frmMfgJrnlComparision
         'PanelControl1
         '
         Me.PanelControl1.Controls.Add(Me.btnCustomize)
-        Me.PanelControl1.Controls.Add(Me.PlnTotal)
         Me.PanelControl1.Controls.Add(Me.lbTotal)
+        Me.PanelControl1.Controls.Add(Me.PlnTotal)
         Me.PanelControl1.Controls.Add(Me.lblTitle)
         Me.PanelControl1.Dock = System.Windows.Forms.DockStyle.Top
         Me.PanelControl1.Location = New System.Drawing.Point(0, 0)
@@ -333,7 +333,7 @@ Partial Class frmMfgJrnlComparision
         'SaveFileDialog1
         '
         Me.SaveFileDialog1.DialogStyle = Vista_Api.DialogStyle.Vista
-        Me.SaveFileDialog1.FileName = "Manufacturing Journal: Cost Variance"
+        Me.SaveFileDialog1.FileName = "Manufacturing Journal - Cost Variance"
         Me.SaveFileDialog1.Options.AddExtension = True
         Me.SaveFileDialog1.Options.AutoUpgradeEnabled = True
         Me.SaveFileDialog1.Options.CheckFileExists = False
