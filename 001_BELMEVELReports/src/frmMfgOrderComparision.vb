@@ -65,7 +65,7 @@ Imports DevExpress.XtraTreeList
     End Sub
 
     Private Sub BarButtonMHT_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-        ExportTo("Mht Files | *.mht", ".mht", AddressOf Me.tv.ExportToHtml)
+        ExportTo("Mht Files | *.mht", ".mht", AddressOf Me.tv.ExportToMht)
     End Sub
 
     Private Sub BarButtonRTF_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
