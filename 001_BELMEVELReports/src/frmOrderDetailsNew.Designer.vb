@@ -14,6 +14,9 @@ Partial Class frmOrderDetails
     ' ''Form overrides dispose to clean up the component list.
     Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
         If Disposing Then
+            If Not components Is Nothing Then
+                components.Dispose()
+            End If
         End If
         MyBase.Dispose(Disposing)
     End Sub
