@@ -3,6 +3,11 @@ Partial Class frmReceiptAndPayment
 
     'Form overrides dispose to clean up the component list.
     Protected Overrides Sub Dispose(ByVal Disposing As Boolean)
+        If Disposing Then
+            If Not components Is Nothing Then
+                components.Dispose()
+            End If
+        End If
         MyBase.Dispose(Disposing)
     End Sub
     Friend WithEvents Label101 As System.Windows.Forms.Label
