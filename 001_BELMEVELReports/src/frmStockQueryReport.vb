@@ -141,7 +141,7 @@ Partial Public Class frmStockQueryReport
 	''' dialog (DlgCRStockQuery: the stock item), as for every report (BaseReports.ShowCustomize).
 	''' </summary>
 	Private Sub ShowCustomize(ByVal eTab As Global.BELMEVEL.eTabIndex, Optional ByVal iUserTabIndex As Integer = 0, Optional ByRef selectControl As Object = Nothing)
-		Dim fDlg As New frmCustomizeSmartReports
+		Using fDlg As New frmCustomizeSmartReports
 
 		' Custom columns are added before the dialog is shown so that they appear in it when it
 		' opens.
@@ -161,6 +161,7 @@ Partial Public Class frmStockQueryReport
 		If fDlg.ShowDialog() = DialogResult.OK Then
 			Me.UpdateReport()
 		End If
+		End Using
 	End Sub
 
 	''' <summary>Offers the main grid's columns in the customize dialog, the hidden ones unchecked.</summary>
