@@ -17,6 +17,13 @@ Public Class frmSyncLocalData
         Me.Close()
     End Sub
 
+    Private Sub frmSyncLocalData_FormClosedReleaseSync(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        If Not Me.Sync Is Nothing Then
+            Me.Sync.Dispose()
+            Me.Sync = Nothing
+        End If
+    End Sub
+
     Private Sub btnSynchronize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSynchronize.Click
         ' Any earlier SyncLocalData is disposed before being replaced, so the form never holds two
         ' at once.
