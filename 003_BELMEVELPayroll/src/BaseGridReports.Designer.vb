@@ -5,6 +5,9 @@ Partial Class BaseGridReports
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
         MyBase.Dispose(disposing)
     End Sub
 
@@ -150,7 +153,7 @@ Partial Class BaseGridReports
         Me.BarManager1.DockControls.Add(Me.barDockControlRight)
         Me.BarManager1.Form = Me
         Me.BarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.barDelete, Me.barDeleteAll, Me.barPost, Me.barPostAll, Me.BarCustomize, Me.BarExport, Me.BarClose})
-        Me.BarManager1.MaxItemId = 7
+        Me.BarManager1.MaxItemId = 8
         '
         'Bar2
         '
@@ -184,7 +187,7 @@ Partial Class BaseGridReports
         'barPostAll
         '
         resources.ApplyResources(Me.barPostAll, "barPostAll")
-        Me.barPostAll.Id = 4
+        Me.barPostAll.Id = 7
         Me.barPostAll.Name = "barPostAll"
         '
         'BarCustomize
