@@ -193,6 +193,9 @@ Partial Class BaseMasterReports
         '
         Me.Masters.Caption = "Masters"
         Me.Masters.Expanded = True
+        Me.Masters.ItemLinks.Add(Me.NavGrade)
+        Me.Masters.ItemLinks.Add(Me.NavAllowance)
+        Me.Masters.ItemLinks.Add(Me.NavDeductions)
         Me.Masters.Name = "Masters"
         Me.Masters.SmallImageIndex = 6
         '
