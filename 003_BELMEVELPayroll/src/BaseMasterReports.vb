@@ -30,7 +30,7 @@ Partial Friend Class BaseMasterReports
         If keyData = Keys.Enter Then
             Me.NavBarControl1.Focus()
         End If
-
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 #End Region
 #Region "flow"
