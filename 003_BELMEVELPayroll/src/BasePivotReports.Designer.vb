@@ -128,11 +128,11 @@ Partial Class BasePivotReports
         '
         Me.Panel1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Panel1.Controls.Add(Me.Label1)
         Me.Panel1.Controls.Add(Me.dtEditEndDate)
+        Me.Panel1.Controls.Add(Me.Label1)
         Me.Panel1.Controls.Add(Me.btnApply)
-        Me.Panel1.Controls.Add(Me.Label2)
         Me.Panel1.Controls.Add(Me.dtEditStartDate)
+        Me.Panel1.Controls.Add(Me.Label2)
         Me.Panel1.Location = New System.Drawing.Point(4, 2)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(596, 24)
@@ -141,7 +141,7 @@ Partial Class BasePivotReports
         'Label1
         '
         Me.Label1.Dock = System.Windows.Forms.DockStyle.Left
-        Me.Label1.Location = New System.Drawing.Point(120, 0)
+        Me.Label1.Location = New System.Drawing.Point(200, 0)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(80, 24)
         Me.Label1.TabIndex = 0
@@ -158,7 +158,7 @@ Partial Class BasePivotReports
         Me.dtEditEndDate.EditWidth = 80
         Me.dtEditEndDate.FirstOfTheMonth = True
         Me.dtEditEndDate.IsDirty = False
-        Me.dtEditEndDate.Location = New System.Drawing.Point(200, 0)
+        Me.dtEditEndDate.Location = New System.Drawing.Point(280, 0)
         Me.dtEditEndDate.Name = "dtEditEndDate"
         Me.dtEditEndDate.NextEndTime = Nothing
         Me.dtEditEndDate.NextStartTime = Nothing
@@ -220,7 +220,7 @@ Partial Class BasePivotReports
         Me.dtEditStartDate.EditWidth = 80
         Me.dtEditStartDate.FirstOfTheMonth = True
         Me.dtEditStartDate.IsDirty = False
-        Me.dtEditStartDate.Location = New System.Drawing.Point(280, 0)
+        Me.dtEditStartDate.Location = New System.Drawing.Point(120, 0)
         Me.dtEditStartDate.Name = "dtEditStartDate"
         Me.dtEditStartDate.NextEndTime = Nothing
         Me.dtEditStartDate.NextStartTime = Nothing
