@@ -50,19 +50,18 @@ Imports DevExpress.XtraGrid.Views.Grid
         'Date: 29-10-2016 [Ref: Task ID= 13621]
         PivotGrd.BeginUpdate()
 
-        ' The layout file name is the selected view's value plus the extension, relative to the
-        ' working directory.
-        Dim sPivLayoutFileName As String = cboViews.EditValue.ToString + XML_EXT
+        ' The layout file is the one Alt+S saves: the view's displayed text in the Layouts folder.
+        Dim sPivLayoutFileName As String = LAY_DIR + cboViews.Text + XML_EXT
         If Not System.IO.File.Exists(sPivLayoutFileName) Then
             'Used BuildPivotGridLayout to save default layout if no view selected in cboBox
             BuildPivotGridLayout()
             cboViews.EditValue = DEFAULT_PIVOT 'Ref:#C0013
         Else
-            PivotGrd.RestoreLayoutFromXml(cboViews.EditValue.ToString + XML_EXT)
+            PivotGrd.RestoreLayoutFromXml(sPivLayoutFileName)
         End If
         PivotGrd.EndUpdate()
 
-        UpdateDataSource(True)
+        UpdateDataSource(False)
     End Sub
 
     Private Sub barClose_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barClose.ItemClick
