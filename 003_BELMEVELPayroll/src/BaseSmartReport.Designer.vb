@@ -140,7 +140,7 @@ Partial Class BaseSmartReport
         Me.PrintBarManager1.Form = Me
         Me.PrintBarManager1.Images = Nothing
         Me.PrintBarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.PrintPreviewBarItem21, Me.PrintPreviewBarItem22, Me.PrintPreviewBarItem1, Me.PrintPreviewBarItem2, Me.PrintPreviewBarItem3, Me.PrintPreviewBarItem4, Me.PrintPreviewBarItem5, Me.PrintPreviewBarItem6, Me.PrintPreviewBarItem7, Me.PrintPreviewBarItem8, Me.PrintPreviewBarItem9, Me.PrintPreviewBarItem10, Me.PrintPreviewBarItem11, Me.ZoomBarEditItem1, Me.PrintPreviewBarItem12, Me.PrintPreviewBarItem13, Me.PrintPreviewBarItem14, Me.PrintPreviewBarItem15, Me.PrintPreviewBarItem16, Me.PrintPreviewBarItem17, Me.PrintPreviewBarItem18, Me.PrintPreviewBarItem19, Me.PrintPreviewBarExport, Me.PrintPreviewStaticItem1, Me.PrintPreviewStaticItem2, Me.PrintPreviewStaticItem3, Me.PrintPreviewSubItem1, Me.PrintPreviewSubItem2, Me.BarToolbarsListItem1, Me.PrintPreviewSubItem3, Me.PrintPreviewSubItem4, Me.PrintPreviewBarItem23, Me.PrintPreviewBarItem24, Me.PrintPreviewBarCheckItem2, Me.PrintPreviewBarCheckItem3, Me.PrintPreviewBarCheckItem4, Me.PrintPreviewBarCheckItem5, Me.PrintPreviewBarCheckItem6, Me.PrintPreviewBarCheckItem7, Me.PrintPreviewBarCheckItem8, Me.PrintPreviewBarCheckItem9, Me.PrintPreviewBarCheckItem10, Me.PrintPreviewBarCheckItem11, Me.PrintPreviewBarCheckItem12, Me.PrintPreviewBarCheckItem13, Me.PrintPreviewBarCheckItem14, Me.PrintPreviewBarCheckItem15, Me.PrintPreviewBarCheckItem1, Me.barPost, Me.barCustomize, Me.barFinalisePaySlip})
-        Me.PrintBarManager1.MaxItemId = 52
+        Me.PrintBarManager1.MaxItemId = 53
         Me.PrintBarManager1.PreviewZoom = 0.75
         Me.PrintBarManager1.PrintControl = Me.PrintControl1
         Me.PrintBarManager1.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.PrintPreviewRepositoryItemComboBox1})
@@ -502,7 +502,7 @@ Partial Class BaseSmartReport
         '
         Me.PrintPreviewBarCheckItem1.Caption = "Two Pages"
         Me.PrintPreviewBarCheckItem1.Glyph = CType(resources.GetObject("PrintPreviewBarCheckItem1.Glyph"), System.Drawing.Image)
-        Me.PrintPreviewBarCheckItem1.Id = 50
+        Me.PrintPreviewBarCheckItem1.Id = 35
         Me.PrintPreviewBarCheckItem1.Name = "PrintPreviewBarCheckItem1"
         '
         'PrintPreviewBarCheckItem2
@@ -668,7 +668,7 @@ Partial Class BaseSmartReport
         'barFinalisePaySlip
         '
         Me.barFinalisePaySlip.Caption = "Fina&lise"
-        Me.barFinalisePaySlip.Id = 51
+        Me.barFinalisePaySlip.Id = 52
         Me.barFinalisePaySlip.Name = "barFinalisePaySlip"
         '
         'BaseSmartReport
