@@ -74,7 +74,7 @@ Friend Class EmpTemp
 
     Public Function GetEmployees(ByVal sQry As String, ByVal fromDate As Date, ByVal endDate As Date) As DataTable
         Dim whereClause As String = " EmployeeMaster.CompID = " & UserLoginInfo.CurrentUser.CompanyID
-        whereClause += " and ((FullDate(EmployeeMaster.JoinDate) between " & UtilityMember.DateSet.FormatDateNew(fromDate.AddDays(-(fromDate.Day) + 1)) & " and " & UtilityMember.DateSet.FormatDateNew(fromDate.AddDays(-(fromDate.Day) + 1 + Date.DaysInMonth(fromDate.Year, fromDate.Month))) & ") or (FullDate(EmployeeMaster.JoinDate) <= " & UtilityMember.DateSet.FormatDateNew(fromDate.AddDays(-(fromDate.Day) + 1)) & "))"
+        whereClause += " and ((FullDate(EmployeeMaster.JoinDate) between " & UtilityMember.DateSet.FormatDateNew(fromDate.AddDays(-(fromDate.Day) + 1)) & " and " & UtilityMember.DateSet.FormatDateNew(fromDate.AddDays(-(fromDate.Day) + Date.DaysInMonth(fromDate.Year, fromDate.Month))) & ") or (FullDate(EmployeeMaster.JoinDate) <= " & UtilityMember.DateSet.FormatDateNew(fromDate.AddDays(-(fromDate.Day) + 1)) & "))"
         If sQry <> "" Then
             whereClause += sQry
         End If
@@ -103,7 +103,7 @@ Friend Class EmpTemp
         " DBPrefix.fnCountOvertime(" & empID & "," & DateSet.FormatDateNew(fromDate) & "," & DateSet.FormatDateNew(toDate) & "," & UserLoginInfo.CurrentUser.CompanyID & ") as Overtime" & _
              " FROM EmployeeMaster " & _
             "WHERE EmployeeMaster.CompID = " & UserLoginInfo.CurrentUser.CompanyID & _
-            " AND EmployeeMaster.EmpID=" & empID & " And ( '" & fromDate & "' between EmployeeMaster.JoinDate and IsNull(EmployeeMaster.retiredate,'" & fromDate & "') or EmployeeMaster.JoinDate <= '" & fromDate & "' )"
+            " AND EmployeeMaster.EmpID=" & empID & " And ( " & DateSet.FormatDateNew(fromDate) & " between EmployeeMaster.JoinDate and IsNull(EmployeeMaster.retiredate," & DateSet.FormatDateNew(fromDate) & ") or EmployeeMaster.JoinDate between " & DateSet.FormatDateNew(fromDate) & " and " & DateSet.FormatDateNew(toDate) & " )"
 
 
         Return objPayrollDBLayer.GetTable(DBTables.GetTableWithAlias(ConstTables.Employee, True), str)
@@ -151,8 +151,8 @@ Friend Class EmpTemp
 
         whereClause += " and (" & objDBLayer.NumberSet.FullDate(DBTables.GetTable("HolidayDetl") & "." & DBTables.GetFieldName("Date")) & " between " & _
             DateSet.FormatDateNew(fromDate) & " AND " & DateSet.FormatDateNew(toDate) & _
-            " OR " & objDBLayer.NumberSet.FullDate(DBTables.GetTable("HolidayDetl") & "." & DBTables.GetFieldName("ApplicableFrom")) & " <= " & DateSet.FormatDateNew(toDate) & _
-            " AND ApplicableTo is null OR ApplicableTo >= " & DateSet.FormatDateNew(toDate) & ")"
+            " OR (" & objDBLayer.NumberSet.FullDate(DBTables.GetTable("HolidayDetl") & "." & DBTables.GetFieldName("ApplicableFrom")) & " <= " & DateSet.FormatDateNew(toDate) & _
+            " AND (ApplicableTo is null OR ApplicableTo >= " & DateSet.FormatDateNew(toDate) & ")))"
 
         empQry = objDBLayer.RetrieveQueryFromDataTable()
         If empQry <> String.Empty Then
@@ -238,7 +238,8 @@ Friend Class EmpTemp
         whereClause = DBTables.GetTable("EmployeeMaster") & "." & DBTables.GetFieldName("CompID") & " = " & UserLoginInfo.CurrentUser.CompanyID
         whereClause += " and (" & DateSet.FormatDateNew(fromDate) & " between LeaveRegister.FromDate and Isnull(LeaveRegister.Todate," & DateSet.FormatDateNew(fromDate) & ")" & _
             " OR " & DateSet.FormatDateNew(toDate) & " between LeaveRegister.FromDate and Isnull(LeaveRegister.Todate," & DateSet.FormatDateNew(toDate) & _
-            ") OR FullDate(LeaveRegister.FromDate) = " & DateSet.FormatDateNew(fromDate) & " OR FullDate(LeaveRegister.Todate) = " & DateSet.FormatDateNew(toDate) & ")"
+            ") OR FullDate(LeaveRegister.FromDate) = " & DateSet.FormatDateNew(fromDate) & " OR FullDate(LeaveRegister.Todate) = " & DateSet.FormatDateNew(toDate) & _
+            " OR FullDate(LeaveRegister.FromDate) between " & DateSet.FormatDateNew(fromDate) & " and " & DateSet.FormatDateNew(toDate) & ")"
 
         empQry = objDBLayer.RetrieveQueryFromDataTable()
         If empQry <> String.Empty Then
