@@ -37,6 +37,7 @@ Public Class EmployeeClassDetails
 
     Public Sub New(ByVal view As EmployeeClassDetailsView, ByVal row As DataRow)
         MyBase.New(view)
+        CType(Me, IEmployeeClassDetails).LoadDataRow(row)
     End Sub
 
     Public Sub New(ByVal view As EmployeeClassDetailsView)
