@@ -28,6 +28,7 @@ Public Class EmployeeLoan
 
     Public Sub New(ByVal view As EmployeeLoanView, ByVal row As DataRow)
         MyBase.New(view)
+        CType(Me, IEmployeeLoan).LoadDataRow(row)
     End Sub
 
     Public Sub New(ByVal view As EmployeeLoanView)
