@@ -39,8 +39,8 @@ Friend Class LeaveMaster
             " AND LeaveID = " & LeaveID & _
             " AND LeaveRegisterID in " & _
             "(select Max(LeaveRegisterID) from leaveregister where EmpID = " & empID & _
-            " AND PMonth <= " & Month & _
-            " AND PYear <= " & Year & _
+            " AND (PYear < " & Year & " OR (PYear = " & Year & _
+            " AND PMonth <= " & Month & "))" & _
             " AND LeaveID = " & LeaveID & ")"
 
         Return objPayrollDBLayer.GetTable(DBTables.GetTable("LeaveRegister"), str)
@@ -75,7 +75,8 @@ Friend Class LeaveMaster
 
         str = "SELECT SUM(Leaveused) as CLused From LeaveRegister WHERE EmpID = " & EmpID & " and LeaveID = " & LeaveID & "" & _
                 " AND CompID = " & UserLoginInfo.CurrentUser.CompanyID & " and FromDate <= " & DateSet.FormatDateNew(ToDate) & _
-                " and PMonth = " & Month(FromDate) & " and (year (LeaveRegister.ToDate) <= " & Year(ToDate) & ")"
+                " and PMonth = " & Month(FromDate) & " and (year (LeaveRegister.ToDate) <= " & Year(ToDate) & ")" & _
+                " and PYear = " & Year(FromDate)
 
         Return objPayrollDBLayer.GetTable(DBTables.GetTable("LeaveRegister"), str)
 
@@ -92,7 +93,8 @@ Friend Class LeaveMaster
 
         str = "SELECT SUM(Leaveused) as CLused From LeaveRegister WHERE EmpID = " & EmpID & "" & _
                 " AND CompID = " & UserLoginInfo.CurrentUser.CompanyID & _
-                " and PMonth = " & Month(FromDate) & " and (year (LeaveRegister.ToDate) <= " & Year(ToDate) & ")"
+                " and PMonth = " & Month(FromDate) & " and (year (LeaveRegister.ToDate) <= " & Year(ToDate) & ")" & _
+                " and PYear = " & Year(FromDate)
 
         Return objPayrollDBLayer.GetTable(DBTables.GetTable("LeaveRegister"), str)
 
