@@ -8,7 +8,7 @@ Partial Class MasterPayrollBaseClass
     Public ReadOnly Property ImageFolder() As String
         Get
             Dim v = My.Settings.ImageHome
-            If (v.Substring(v.Length - 1) <> "\") Then
+            If (v.Length > 0 AndAlso v.Substring(v.Length - 1) <> "\") Then
                 v = v + "\"
             End If
             v = v + "Emp" + "\"
