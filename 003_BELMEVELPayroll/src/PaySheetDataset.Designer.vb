@@ -388,6 +388,7 @@ Public Class PaySheetDataset
         Dim ds As PaySheetDataset = New PaySheetDataset()
         Dim type As Global.System.Xml.Schema.XmlSchemaComplexType = New Global.System.Xml.Schema.XmlSchemaComplexType()
         Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
+        xs.Add(ds.GetSchemaSerializable)
         Dim any As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
         any.Namespace = ds.Namespace
         sequence.Items.Add(any)
