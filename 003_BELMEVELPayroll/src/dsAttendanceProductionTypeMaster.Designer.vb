@@ -228,7 +228,10 @@ Public Class dsAttendanceProductionTypeMaster
         Dim ds As dsAttendanceProductionTypeMaster = New dsAttendanceProductionTypeMaster()
         Dim type As Global.System.Xml.Schema.XmlSchemaComplexType = New Global.System.Xml.Schema.XmlSchemaComplexType()
         Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
-        sequence.Items.Add(New Global.System.Xml.Schema.XmlSchemaAny())
+        xs.Add(ds.GetSchemaSerializable)
+        Dim any As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
+        any.Namespace = ds.Namespace
+        sequence.Items.Add(any)
         type.Particle = sequence
         Return type
     End Function
