@@ -51,9 +51,11 @@ Friend Class frmEmpLoan
     End Sub
 
     ''' <summary>
-    ''' After the base form finishes a save, the controls are refilled from the stored loan.
+    ''' After the base form finishes a save, the controls are refilled from the stored loan, unless
+    ''' the form already holds a new unsaved loan.
     ''' </summary>
     Protected Overrides Sub AfterMasterSave2(ByVal e As MasterSaveEventArgs)
+        If Me.empLoan Is Nothing OrElse Me.empLoan.PrimaryKey = -1 Then Exit Sub
         RetrieveData()
     End Sub
 
