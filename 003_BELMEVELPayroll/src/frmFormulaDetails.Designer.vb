@@ -8,6 +8,12 @@ Partial Class frmFormulaDetails
     Private components As System.ComponentModel.IContainer
 
     Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
+        If Disposing Then
+            If Not components Is Nothing Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(Disposing)
     End Sub
     Private WithEvents grd As GridExtensions.DataEntryGrid
     Public WithEvents cmbUnits As Landevel.UI.XpLookUpComboBox
