@@ -102,6 +102,7 @@ Public Class frmHolidayCalender
                 End If
             End If
         Catch ex As Exception
+            MessageError(ex.Message)
         Finally
             ' Errors reported by the view are shown here whether or not the delete went ahead.
             If (holidayView.ErrorOcurred = True) Then
