@@ -77,12 +77,16 @@ Public Class DrawingUtils
     Public Sub DrawDownArrow(ByVal clrForecolor As Drawing.Color)
 
         ' A 4-pixel line above a 2-pixel line forms a small downward arrow near x 4 to 7.
-        DC.DrawLine(New Drawing.Pen(clrForecolor), 4, 20, 7, 20)
-        DC.DrawLine(New Drawing.Pen(clrForecolor), 5, 21, 6, 21)
+        Using pen As New Drawing.Pen(clrForecolor)
+            DC.DrawLine(pen, 4, 20, 7, 20)
+            DC.DrawLine(pen, 5, 21, 6, 21)
+        End Using
 
     End Sub
     Public Sub DrawScreenTitle(ByVal title As String, ByVal clrForecolor As Drawing.Color, ByVal x As Integer, ByVal y As Integer)
-        DC.DrawString(title, gFontStyles.ScreenTitle, New Drawing.SolidBrush(clrForecolor), x, y)
+        Using brush As New Drawing.SolidBrush(clrForecolor)
+            DC.DrawString(title, gFontStyles.ScreenTitle, brush, x, y)
+        End Using
     End Sub
 
     Public Sub DrawScreenTitle(ByVal sTitle As String, ByVal clrForecolor As Drawing.Color)
