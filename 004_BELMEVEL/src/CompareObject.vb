@@ -21,7 +21,7 @@ Public Class CompareObject
 
     Public Overrides Function GetHashCode() As Integer
 
-        Return MyBase.GetHashCode()
+        Return Me.GetType().GetHashCode()
 
     End Function
 
