@@ -27,12 +27,18 @@ Public Class DialogHeader
     End Property
 
     Private Sub DialogHeader_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
-        e.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(CType(135, Byte), CType(206, Byte), CType(250, Byte))), 0, 0, Width, Height)
-        e.Graphics.DrawString(Title, New Font("Arial", 10, FontStyle.Bold), SystemBrushes.WindowText, 5, 5)
+        Using backBrush As New SolidBrush(Color.FromArgb(CType(135, Byte), CType(206, Byte), CType(250, Byte)))
+            e.Graphics.FillRectangle(backBrush, 0, 0, Width, Height)
+        End Using
+        Using titleFont As New Font("Arial", 10, FontStyle.Bold)
+            e.Graphics.DrawString(Title, titleFont, SystemBrushes.WindowText, 5, 5)
+        End Using
         ' Visual Basic treats an empty string as equal to Nothing here, so an empty description is
         ' skipped too.
         If Description <> Nothing Then
-            e.Graphics.DrawString(Description, New Font("Arial", 8.5, FontStyle.Regular), SystemBrushes.WindowText, 20, 20)
+            Using descriptionFont As New Font("Arial", 8.5, FontStyle.Regular)
+                e.Graphics.DrawString(Description, descriptionFont, SystemBrushes.WindowText, 20, 20)
+            End Using
         End If
 
         e.Graphics.DrawRectangle(SystemPens.ControlDark, 0, 0, Width - 1, Height - 1)
