@@ -40,7 +40,7 @@ Public Class Style
     ''' </summary>
     <DebuggerHidden()> _
     Public Shared Function Format(ByVal dt As Date) As String
-        Return Format(CDate(dt), DateFormat)
+        Return dt.ToString(DateFormat)
     End Function
 
     <DebuggerHidden()> _
@@ -54,15 +54,15 @@ Public Class Style
 
         ' DateFormat needs at least 3 characters here and 6 in this branch, or Substring throws.
         If InList(DateFormat.Substring(0, 3).ToLower, "dd.", "mm.") Then
-            [cDate] = Format(DateFormat.Substring(0, 3) & DateFormat.Substring(3, 3) & DateFormat.Substring(0, 3) & DateFormat.Substring(6))
+            [cDate] = DateFormat.Substring(3, 3) & DateFormat.Substring(0, 3) & DateFormat.Substring(6)
         Else
             [cDate] = DateFormat
         End If
         Dim cSQLDate As String
-        cSQLDate = Format(dt, [cDate])
+        cSQLDate = dt.ToString([cDate])
         ' {d ...} is the ODBC date escape; the other branch uses the "#...#" literal form.
         If IsSQLServer Then
-            Return "{d " & Quote(cSQLDate) & "}"
+            Return "{d " & Quote(dt.ToString("yyyy-MM-dd", Globalization.CultureInfo.InvariantCulture)) & "}"
         Else
             Return "#" & cSQLDate & "#"
         End If
@@ -77,12 +77,12 @@ Public Class Style
         Else
             [cDate] = DateFormat
         End If
-        Return "{ts " & Quote(Format(dt, "yyyy-MM-dd HH:mm:ss")) & "}"
+        Return "{ts " & Quote(dt.ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture)) & "}"
     End Function
     <DebuggerHidden()> _
     Public Shared Function FormatTimeForSQL(ByVal dt As Date) As String
         ' A fixed 24-hour pattern, so 3:05:09 PM gives 15:05:09.
-        Return "{t " & Quote(Format(dt, "HH:mm:ss")) & "}"
+        Return "{t " & Quote(dt.ToString("HH:mm:ss", Globalization.CultureInfo.InvariantCulture)) & "}"
     End Function
 
     <DebuggerHidden()> _
