@@ -53,7 +53,7 @@ Public Class MRUManager
         Public Function GetXML() As String
             Return String.Format( _
               "<File FileName=""{0}"" />", _
-              Me.Filename)
+              System.Security.SecurityElement.Escape(Me.Filename))
         End Function
 
         Private Function GetShortDisplayName(ByVal longName As String, ByVal maxLen As Integer) As String
@@ -93,6 +93,7 @@ Public Class MRUManager
 #Region " Constructor and destructor "
 
     Public Sub New()
+        Me.mruList = New System.Collections.ArrayList()
 
 
     End Sub 'New
