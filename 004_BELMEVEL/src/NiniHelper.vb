@@ -108,9 +108,11 @@ Public Class NiniHelper
     Public Sub Write(ByVal configName As String, ByVal key As String, ByVal value As Object)
         ' GetConfig() on the next line reads ConfigName, so it has to be set first.
         Me.ConfigName = configName
+        If GetConfig() Is Nothing Then source.AddConfig(ConfigName)
         GetConfig().Set(key, value)
     End Sub
     Public Sub Write(ByVal key As String, ByVal value As String)
+        If GetConfig() Is Nothing Then source.AddConfig(ConfigName)
         GetConfig().Set(key, value)
     End Sub
     Public Sub Save()
