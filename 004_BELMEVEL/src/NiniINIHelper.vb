@@ -53,10 +53,12 @@ Public Class NiniINIHelper
     Public Sub Write(ByVal configName As String, ByVal key As String, ByVal value As Object)
         ' GetConfig() on the next line reads ConfigName, so it has to be set first.
         Me.ConfigName = configName
-        GetConfig().Set(key, value)
+        Dim config As IConfig = GetConfig()
+        If config Is Nothing Then config = source.AddConfig(configName)
+        config.Set(key, value)
     End Sub
     Public Sub Write(ByVal key As String, ByVal value As String)
-        GetConfig().Set(key, value)
+        Write(ConfigName, key, value)
     End Sub
     Public Sub Save()
         source.Save()
