@@ -414,7 +414,7 @@ Public Class StandardCostValuationMethod
 End Class
 
 ''' <summary>
-''' Combine keeps this side's value and drops the other's, so combining 5 with 8 gives 5.
+''' Combine keeps the other side's value and drops this one's, so combining 5 with 8 gives 8.
 ''' </summary>
 Public NotInheritable Class LastValueSummary
     Inherits SummaryBase
@@ -425,10 +425,12 @@ Public NotInheritable Class LastValueSummary
         Empty = New LastValueSummary(0)
     End Sub
     ''' <summary>
-    ''' Every record starts from the shared Empty (0). The record itself is not read.
+    ''' Each record starts from its own value. A missing value gives the shared Empty (0).
     ''' </summary>
     Public Shared Function CreateSummaryMethod(ByVal sd As SummaryDescriptor, ByVal record As Record) As Syncfusion.Collections.BinaryTree.ITreeTableSummary
-        Return LastValueSummary.Empty
+        Dim obj As Object = sd.GetValue(record)
+        If obj Is Nothing OrElse TypeOf obj Is DBNull Then Return LastValueSummary.Empty
+        Return New LastValueSummary(Convert.ToDouble(obj))
     End Function
 
     Public Sub New(ByVal lastValue As Double)
@@ -448,7 +450,7 @@ Public NotInheritable Class LastValueSummary
 
 
     Public Overloads Function Combine(ByVal other As LastValueSummary) As LastValueSummary
-        Return New LastValueSummary(_LastValue)
+        Return New LastValueSummary(other._LastValue)
     End Function
 
     Public Overrides Function ToString() As String

@@ -14,5 +14,7 @@ namespace Syncfusion.Grouping
 
         public string Name { get; set; }
         public string DataMember { get; set; }
+
+        public object GetValue(Record record) { return record.GetValue(DataMember); }
     }
 }
