@@ -7,6 +7,9 @@ Partial Class BaseScreen
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing Then
+            If components IsNot Nothing Then
+                components.Dispose()
+            End If
         End If
         MyBase.Dispose(disposing)
     End Sub
