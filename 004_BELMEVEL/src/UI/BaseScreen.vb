@@ -17,6 +17,7 @@ Public Class BaseScreen
     Private m_Title As String
     Private m_TitleForeColor As Color
     Private m_LeftBarImage As Bitmap
+    Private m_SideBarHidden As Boolean
 
     Public Event DropDownClick()
     ''' <summary>
@@ -107,14 +108,14 @@ Public Class BaseScreen
 
 
     ''' <summary>
-    ''' The sidebar counts as shown only while the panel is wider than the title button; a narrower
-    ''' panel means collapsed.
+    ''' The sidebar state is kept in m_SideBarHidden; it starts shown, as laid out at design time.
     ''' </summary>
     Protected Sub ShowSideBar()
         'IF Side Bar is already visible exist the sub
-        If Me.pnlLeftContainer.Width > Me.ButtonTitle.Width Then
+        If Not m_SideBarHidden Then
             Return
         End If
+        m_SideBarHidden = False
 
         Me.pnlSeparatorLine.Visible = True
         ' 191 matches the panel width set at design time.
@@ -127,13 +128,13 @@ Public Class BaseScreen
 
     Protected Sub HideSideBar()
         'IF Side Bar is already hidden exist the sub
-        If Me.pnlLeftContainer.Width <= Me.ButtonTitle.Width Then
+        If m_SideBarHidden Then
             Return
         End If
+        m_SideBarHidden = True
 
         Me.pnlSeparatorLine.Visible = False
-        ' Collapsing to exactly the button width makes the width test in ShowSideBar and
-        ' ToggleSidebar read "hidden".
+        ' Collapses the panel to the title button width.
         Me.pnlLeftContainer.Width = Me.ButtonTitle.Width
         Me.ButtonTitle.Visible = False
         Me.pnlLeftContainer.Visible = False
@@ -141,7 +142,7 @@ Public Class BaseScreen
     End Sub
 
     Protected Sub ToggleSidebar()
-        If Me.pnlLeftContainer.Width > Me.ButtonTitle.Width Then 'visible
+        If Not m_SideBarHidden Then 'visible
             HideSideBar()
         Else
             ShowSideBar()
