@@ -10,6 +10,9 @@ Partial Class BaseScreen2
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
         End If
         MyBase.Dispose(disposing)
     End Sub
