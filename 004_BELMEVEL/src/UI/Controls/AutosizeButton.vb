@@ -94,6 +94,7 @@ Namespace UI.Controls
             ' ellipse.
             rect2.Inflate(-6.0F, -6.0F)
             g.FillEllipse(highlightBrush, rect2)
+            highlightBrush.Dispose()
 
             ' Draw focus rectangle
             If (Me.Focused AndAlso Me.ShowFocusCues) Then
