@@ -153,11 +153,11 @@ Class NewLinkLabel
     Private bc As Color
 
     Protected Overloads Overrides Sub OnMouseEnter(ByVal e As System.EventArgs)
-
+        MyBase.OnMouseEnter(e)
     End Sub
 
     Protected Overloads Overrides Sub OnMouseLeave(ByVal e As System.EventArgs)
-
+        MyBase.OnMouseLeave(e)
     End Sub
 
     Protected Overloads Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
