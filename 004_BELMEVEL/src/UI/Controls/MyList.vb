@@ -43,7 +43,7 @@ Public Class MyList
                 ' Heights scale by old / new width, so going from 200 to 400 turns a 30-pixel row
                 ' into 15. Value must not be 0, or the Double quotient is infinite and CInt
                 ' throws.
-                row.Height = CInt(row.Height * iOld / Value)
+                If iOld <> 0 Then row.Height = CInt(row.Height * iOld / Value)
             Next
 
             ResumeLayout()
@@ -67,6 +67,8 @@ Public Class MyList
 
     Public Sub EndUpdate()
         mBeginUpdate = False
+        LayoutRows()
+        UpdateScollbar()
         PerformLayout()
         Invalidate()
     End Sub
@@ -252,15 +254,17 @@ Public Class MyList
                     While iRowIndex < mIRowCollection.Count
 
                         row = DirectCast(InternalGetRow(iRowIndex), BaseRow)
-                        Dim mousePos As Drawing.Point = MousePosition
-                        ' MousePosition is in screen coordinates, and only the row's Top is
-                        ' subtracted, so y 100 with a Top of 40 becomes 60. Top is text and is
+                        Dim mousePos As Drawing.Point = Me.PointToClient(MousePosition)
+                        ' MousePosition is converted to client coordinates, then to content
+                        ' coordinates relative to the row's Top. Top is text and is
                         ' converted implicitly here.
-                        mousePos.Offset(0, -1 * row.Top)
+                        mousePos.Offset(0, GetVScrollBarVal() - 1 * row.Top)
                         row.MousePosition = mousePos
 
 
-                        row.CalculateLayout(Me.CreateGraphics())
+                        Using g As Graphics = Me.CreateGraphics()
+                            row.CalculateLayout(g)
+                        End Using
 
 
                         GetTabStopIndexJustReturn()
@@ -286,12 +290,14 @@ Public Class MyList
                         ' Give the items opportunity to know what state their in so we can tell which one has
                         ' focus.
                         row = DirectCast(InternalGetRow(iRowIndex), BaseRow)
-                        Dim mousePos As Drawing.Point = MousePosition
-                        mousePos.Offset(0, -1 * row.Top)
+                        Dim mousePos As Drawing.Point = Me.PointToClient(MousePosition)
+                        mousePos.Offset(0, GetVScrollBarVal() - 1 * row.Top)
                         row.MousePosition = mousePos
 
 
-                        row.CalculateLayout(Me.CreateGraphics())
+                        Using g As Graphics = Me.CreateGraphics()
+                            row.CalculateLayout(g)
+                        End Using
                         ' This is called so our items on this tabstop can update focus since only one control in the 
                         ' host can have focus at a time unlike Windows Forms which allow us to have focus on 
                         ' the host and have focus inside at the same time.
@@ -477,8 +483,8 @@ Public Class MyList
     End Function
 
     ''' <summary>
-    ''' The scroll height is the last row's Top, or 200 when the list is empty, divided by Zoom. A
-    ''' Top of 422 at Zoom 2 gives 211.
+    ''' The scroll height is the last row's Top plus its Height, or 200 when the list is empty,
+    ''' divided by Zoom. A bottom of 422 at Zoom 2 gives 211.
     ''' </summary>
     Private Sub UpdateScollbar()
 
@@ -489,7 +495,7 @@ Public Class MyList
         Dim i As Integer
         If Not mIRowCollection Is Nothing Then
             If mIRowCollection.Count > 0 Then
-                i = CInt(DirectCast(mIRowCollection(mIRowCollection.Count - 1), BaseRow).Top)
+                i = CInt(DirectCast(mIRowCollection(mIRowCollection.Count - 1), BaseRow).Top) + DirectCast(mIRowCollection(mIRowCollection.Count - 1), BaseRow).Height
                 worldSize.Height = i
             End If
         End If
