@@ -50,9 +50,9 @@ Partial Class Form1
         'OleDbConnection1
         '
         Me.OleDbConnection1.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Password=""""; User ID=Admin;Data Source=F:\Safe" & _
-            "\SoftNet.mdb" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Jet OLEDB:System database="""";Jet OLEDB:Database Pass" & _
+            "\SoftNet.mdb;" & "Jet OLEDB:System database="""";Jet OLEDB:Database Pass" & _
             "word="""";Jet OLEDB:Engine Type=5;Jet OLEDB:Global Bulk Transactions=1;Jet OLEDB:Crea" & _
-            "te System Database=False;Jet OLEDB:Encrypt Database=False;Jet OLEDB:Don"
+            "te System Database=False;Jet OLEDB:Encrypt Database=False"
         '
         'OleDbSelectCommand1
         '
