@@ -54,6 +54,14 @@ Namespace UI
                 ix = ix + 20
             End While
 
+            Pn1.Dispose()
+            alpha.Dispose()
+            BELMEVELLogo.Dispose()
+            pBELMEVELLogo.Dispose()
+            grBr.Dispose()
+            g.Dispose()
+            bp.Dispose()
+
         End Sub
 
     End Class
