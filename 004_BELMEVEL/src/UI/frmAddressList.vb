@@ -105,7 +105,10 @@ Public Class frmAddressList
     End Sub
 
     Private Sub txtSearch_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSearch.TextChanged
-
+        ' cboBy's text is the column name and the search text is matched anywhere, with
+        ' quotes doubled. For example, LedgerName and O'N give LedgerName Like '%O''N%'.
+        If Me.dv Is Nothing Then Exit Sub
+        Me.dv.RowFilter = Me.cboBy.Text & " Like '%" & Replace(Me.txtSearch.Text, "'", "''") & "%'"
     End Sub
 
     Public Function SelectedItem() As Object
@@ -121,11 +124,8 @@ Public Class frmAddressList
 
 
             Case Else
-                ' cboBy's text is the column name and the search text is matched anywhere, with
-                ' quotes doubled. For example, LedgerName and O'N give LedgerName Like '%O''N%'.
-                ' This runs before the key reaches the textbox, so the text is from before this
-                ' keystroke. Returning False lets the key through.
-                Me.dv.RowFilter = Me.cboBy.Text & " Like '%" & Replace(Me.txtSearch.Text, "'", "''") & "%'"
+                ' The filter is applied in txtSearch_TextChanged once the textbox holds the new
+                ' text. Returning False lets the key through.
                 Exit Function
 
         End Select
