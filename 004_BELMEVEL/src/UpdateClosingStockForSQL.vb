@@ -13,6 +13,7 @@ Public Class UpdateClosingStockForSQL
         cnTarget.Open(gCon.GetDestinationProvider & GetDatabase)
 
         Dim rsSqlMasterInventory As New ADODB.Recordset
+        Try
         Dim strSql As String
         ' Picks ledgers that appear in inventory lines of voucher types having a product code,
         ' highest sorder first. eFormName.VoucherType is concatenated as its numeric value.
@@ -38,6 +39,7 @@ Public Class UpdateClosingStockForSQL
                     sngClosingValue = ldrsOpeningBalance.Fields.Item("OPENINGVALUE").Value
                     sngClosingQty = ldrsOpeningBalance.Fields.Item("OPENINGQTY").Value
                 End If
+                ldrsOpeningBalance.Close()
 
                 'Query for Adding the Normal Ledger, This query will work alone as because the Parameters are not Connected ..!
                 Dim sSql As String
@@ -60,6 +62,10 @@ Public Class UpdateClosingStockForSQL
 
             Loop
         End With
+        Finally
+            If rsSqlMasterInventory.State <> ADODB.ObjectStateEnum.adStateClosed Then rsSqlMasterInventory.Close()
+            cnTarget.Close()
+        End Try
     End Sub
 
     ''' <summary>
