@@ -21,6 +21,7 @@ Public Class UpdateDateFields
     Private Sub UpdateDateField()
         Dim cnTarget As New ADODB.Connection
         cnTarget.Open(gCon.GetDestinationProvider & GetDatabase)
+        cnTarget.BeginTrans()
 
 
         Dim rsTarget As New ADODB.Recordset
@@ -48,11 +49,13 @@ Public Class UpdateDateFields
             cnTarget.Execute(strQry)
             strQry = "UPDATE TRN_BATCH SET EXPIRYDATE = '" & Format(NewDate, GetSysFormat("d")).Replace("'", "''") & "'"
             cnTarget.Execute(strQry)
+            cnTarget.CommitTrans()
         Catch ex As Exception
+            cnTarget.RollbackTrans()
             If CSLMailCom = True Then
                 Dim mailCom As New CSLMail.CSLMailClass
                 mailCom.MailTitle = "Release24Feb2010Score134_BELMEVEL"
-                mailCom.MailBody = "As there is some error {" & ErrorMsg & "} in Release24Feb2010Score134_BELMEVEL " & " for Company " & gCompanyName
+                mailCom.MailBody = "As there is some error {" & ErrorMsg & " " & ex.Message & "} in Release24Feb2010Score134_BELMEVEL " & " for Company " & gCompanyName
 
                 mailCom.MailToAddress = "support@vendor.example,developer@vendor.example"
                 mailCom.Send()
