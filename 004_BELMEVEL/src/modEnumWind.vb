@@ -25,7 +25,7 @@ Module modEnumWind
         ' Initialize static variable m_iCount, which counts 
         ' the windows we come into contact with
         If m_iCount = 0 Then
-            m_hWndPrevious = hWnd
+            m_hWndPrevious = 0
         ElseIf m_iCount > 1000 Then
             ' Reset the counter
             m_iCount = 0
@@ -57,6 +57,9 @@ Module modEnumWind
 
             ' Return next window
             EnumWindowsProc = hWndNext
+        Else
+            ' Reset the counter
+            m_iCount = 0
         End If
     End Function
     Private Function IsThisApp(ByVal hWnd As Integer) As Boolean
