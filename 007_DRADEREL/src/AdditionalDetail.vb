@@ -114,15 +114,15 @@ Imports BELMEVEL
             'Open the Tag 
             sXML = String.Concat(sXML, "<", sTagName)
 
-            ' The decimal becomes text through its default ToString, so the decimal separator
-            ' follows the current culture. With tag "Duty", total 150.50 and name "Freight" the
+            ' The decimal becomes text through the invariant culture, so the decimal separator
+            ' is always a point. With tag "Duty", total 150.50 and name "Freight" the
             ' result is <Duty AdditionalDutyAmount = "150.50">Freight</Duty>.
-            sXML = String.Concat(sXML, " AdditionalDutyAmount", " = ", Chr(34), mTotalAmount, Chr(34))
+            sXML = String.Concat(sXML, " AdditionalDutyAmount", " = ", Chr(34), mTotalAmount.ToString(System.Globalization.CultureInfo.InvariantCulture), Chr(34))
 
             sXML = String.Concat(sXML, ">")
 
-            ' The name goes in as the element text exactly as held.
-            sXML = String.Concat(sXML, mName)
+            ' The name goes in as the element text with XML special characters escaped.
+            sXML = String.Concat(sXML, System.Security.SecurityElement.Escape(mName))
 
             sXML = String.Concat(sXML, "</", sTagName, ">")
 
