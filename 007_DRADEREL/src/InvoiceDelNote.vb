@@ -85,7 +85,7 @@ Public Class InvoiceDelNote
         Dim sb As New System.Text.StringBuilder
         sb.Append("SELECT	ShipDeliveryNote,	 ")
         sb.Append("			ShippingDate	 ")
-        sb.Append("FROM		InvoiceDelNote	 ")
+        sb.Append("FROM		InvoiceDelNotes	 ")
         Return sb.ToString
     End Function
 
