@@ -107,19 +107,19 @@ Public Class ManufacturingOrderAttachmentDetail
         s.Append(Me.IsDisplayImage)
         s.Append("</IsDisplayImage>")
         s.Append("<Data>")
-        s.Append(Byte2Str(Me.Data))
+        s.Append(XmlText(Byte2Str(Me.Data)))
         s.Append("</Data>")
         s.Append("<Extension>")
-        s.Append(Me.Extension)
+        s.Append(XmlText(Me.Extension))
         s.Append("</Extension>")
         s.Append("<FileName>")
-        s.Append(Me.FileName)
+        s.Append(XmlText(Me.FileName))
         s.Append("</FileName>")
         s.Append("<FilePath>")
-        s.Append(Me.FilePath)
+        s.Append(XmlText(Me.FilePath))
         s.Append("</FilePath>")
         s.Append("<ParentID>")
-        s.Append(Me.ParentID)
+        s.Append(XmlText(Me.ParentID))
         s.Append("</ParentID>")
         s.Append("</MfgOrderAttachmentDetail>")
         Return s.ToString
@@ -145,6 +145,10 @@ Public Class ManufacturingOrderAttachmentDetail
     Private Function Byte2Str(ByVal b As Byte()) As String
         If Not b Is Nothing AndAlso b.Length > 0 Then Return System.Text.Encoding.Unicode.GetString(b)
         Return ""
+    End Function
+
+    Private Function XmlText(ByVal v As String) As String
+        Return System.Security.SecurityElement.Escape(v)
     End Function
 #End Region
 
