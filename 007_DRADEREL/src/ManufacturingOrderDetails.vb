@@ -164,7 +164,8 @@ Public Class ManufacturingOrderDetails
         sb.Append("			ProjectID,	 ")
         sb.Append("			Quantity,	 ")
         sb.Append("			RoutingID,	 ")
-        sb.Append("			StockItemID	 ")
+        sb.Append("			StockItemID,	 ")
+        sb.Append("			Status	 ")
         sb.Append("FROM		ManufacturingOrderDetails	 ")
         Return sb.ToString
     End Function
