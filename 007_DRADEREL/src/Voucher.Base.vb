@@ -2197,10 +2197,11 @@ Public Overrides Sub Delete() Implements IVoucher.Delete
 #Region "Operators"
 
     Public Overloads Shared Operator =(ByVal V1 As GeneralVoucher, ByVal V2 As Voucher) As Boolean
+        Return Object.ReferenceEquals(V1, V2)
     End Operator
 
     Public Overloads Shared Operator <>(ByVal V1 As GeneralVoucher, ByVal V2 As Voucher) As Boolean
-
+        Return Not Object.ReferenceEquals(V1, V2)
     End Operator
 #End Region
 
