@@ -532,7 +532,7 @@ Public Class StateDataset
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Overloads Function AddrowRow(ByVal Name As String, ByVal Code As Integer, ByVal Country As String, ByVal parentdatarootRowBydataroot_row As datarootRow) As rowRow
             Dim rowrowRow As rowRow = CType(Me.NewRow,rowRow)
-            rowrowRow.ItemArray = New Object() {Name, Code, Country, parentdatarootRowBydataroot_row(1)}
+            rowrowRow.ItemArray = New Object() {Name, Code, Country, If(parentdatarootRowBydataroot_row Is Nothing, Nothing, parentdatarootRowBydataroot_row(1))}
             Me.Rows.Add(rowrowRow)
             Return rowrowRow
         End Function
