@@ -92,7 +92,7 @@ Partial Class DlgBackup
         Me.ButtonOptions.Name = "ButtonOptions"
         Me.ButtonOptions.Size = New System.Drawing.Size(120, 22)
         Me.ButtonOptions.TabIndex = 8
-        Me.ButtonOptions.Text = "&Backup Options"
+        Me.ButtonOptions.Text = "Backup O&ptions"
         Me.ButtonOptions.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'ButtonCancel
