@@ -13,9 +13,11 @@ Partial Class MDIMain
         Try
             If SingleInstance IsNot Nothing Then SingleInstance.Close()
             Call ShutdownVS()
-            MyBase.Dispose(Disposing)
         Catch ex As Exception
             DisplayException(ex)
+        Finally
+            If Disposing AndAlso components IsNot Nothing Then components.Dispose()
+            MyBase.Dispose(Disposing)
         End Try
 
     End Sub
