@@ -59,8 +59,10 @@ Partial Class frmPageFinish
         '
         'frmPageFinish
         '
+        Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.Label3)
         Me.Name = "frmPageFinish"
+        Me.Controls.SetChildIndex(Me.Label1, 0)
         Me.Controls.SetChildIndex(Me.Label3, 0)
         CType(Me.Panel1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
