@@ -154,13 +154,19 @@ Public Class GroupControl
             setValue = 0
         End If
 
+        If setHeight < 0 Then
+            setHeight = clientHeight - setValue
+        End If
+
         VerticalScrollBar.Value = setValue
         VerticalScrollBar.LargeChange = setHeight
         VerticalScrollBar.Maximum = clientHeight
 
 
+        Dim groupTop As Integer = 0
         For Each rg As RowGroup In mRowGroups
-            rg.Top = -VerticalScrollBar.Value
+            rg.Top = groupTop
+            groupTop += rg.Height
             rg.Width = MyBase.ClientRectangle.Width - VerticalScrollBar.Width
         Next
 
@@ -198,7 +204,7 @@ Public Class GroupControl
     End Sub
 
     Private Sub MyList_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs)
-        Dim origin As Point = New Point(CInt(e.X + VerticalScrollBar.Value), CInt(e.Y))
+        Dim origin As Point = New Point(CInt(e.X), CInt(e.Y + VerticalScrollBar.Value))
         Dim pt As Point = origin
 
         Dim r As Row = Me.GetRowFromPoint(pt)
@@ -215,13 +221,6 @@ Public Class GroupControl
 
         For Each rg As RowGroup In mRowGroups
 
-            If Me.VerticalScrollBar.Visible = True Then
-                If mHoverItem IsNot Nothing Then
-                    mHoverItem.Height = 15
-                    mHoverItem.mVisible = False
-                End If
-            End If
-
             If (Not rg.Visible) Then
                 Continue For
             End If
@@ -234,13 +233,6 @@ Public Class GroupControl
 
                     r = r0.Bounds()
                     If r.Contains(pt) Then
-
-                        If Me.VerticalScrollBar.Visible = True Then
-                            If mHoverItem IsNot Nothing Then
-                                mHoverItem.Height = 15
-                                mHoverItem.mVisible = False
-                            End If
-                        End If
 
                         Return r0
                     End If
@@ -303,7 +295,7 @@ Public Class GroupControl
 
         For Each rg As RowGroup In mRowGroups
             If b Then
-                If rg.Visible Then
+                If rg.Visible AndAlso rg.Rows.Count > 0 Then
                     Return rg.Rows(0)
                 End If
             Else
@@ -390,7 +382,7 @@ Public Class GroupControl
     ''' Releasing the mouse over empty space selects Nothing, which clears the selection.
     ''' </summary>
     Private Sub GroupControl_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        Dim origin As Point = New Point(CInt(e.X + VerticalScrollBar.Value), CInt(e.Y))
+        Dim origin As Point = New Point(CInt(e.X), CInt(e.Y + VerticalScrollBar.Value))
         Dim pt As Point = origin
 
         Dim r As Row = Me.GetRowFromPoint(pt)
@@ -586,8 +578,10 @@ Public Class RowGreen
 
         Dim y As Integer
 
-        e.Graphics.FillPath(Brushes.WhiteSmoke, GetPath(New Rectangle(0, mRow.Top + 5, 15, 8)))
-        e.Graphics.DrawPath(New Pen(Color.Silver), GetPath(New Rectangle(0, mRow.Top + 5, 15, 8)))
+        Using badgePath As System.Drawing.Drawing2D.GraphicsPath = GetPath(New Rectangle(0, mRow.Top + 5, 15, 8)), silverPen As New Pen(Color.Silver)
+            e.Graphics.FillPath(Brushes.WhiteSmoke, badgePath)
+            e.Graphics.DrawPath(silverPen, badgePath)
+        End Using
 
         ml = e.Graphics.MeasureString(Statistics, SystemFonts.DefaultFont).Width
 
@@ -604,6 +598,9 @@ Public Class RowGreen
 
 
         e.Graphics.DrawString(Statistics, Style.FontSystemFontTitle, Brushes.White, ml + 4, Top + 15, Style.gDIstringFormat)
+
+        graphicsPath.Dispose()
+        myGreenBrush.Dispose()
 
     End Sub
 
