@@ -505,7 +505,7 @@ Namespace Net
         ''' reserved and must be zero.
         ''' </summary>
         <DllImport("wininet", EntryPoint:="InternetGetConnectedState", CharSet:=System.Runtime.InteropServices.CharSet.Ansi, SetLastError:=True, ExactSpelling:=True)> _
-        Public Shared Function InternetGetConnectedState(ByRef dwFlags As Long, ByVal dwReserved As Long) As Long
+        Public Shared Function InternetGetConnectedState(ByRef dwFlags As Integer, ByVal dwReserved As Integer) As Integer
         End Function
 
         Public Sub New()
