@@ -115,16 +115,16 @@ Public Class frmPayrollGallery
     ''' </summary>
     ''' <seealso cref="eGallery"/>
     Private Sub LoadDataEntryItems()
-        ' Payments and Contras both count with this clause, so each caption shows the combined
-        ' total of both types. The constants sit inside quotes, so they must hold no single quote.
-        Dim CreditWhereClause As String = "vType IN ('" & Common.GetConstant("PAYMENT") & "','" & Common.GetConstant("CONTRA") & "')"
-        Dim DebitWhereClause As String = "vType IN ('" & Common.GetConstant("RECEIPT") & "','" & Common.GetConstant("JOURNAL") & "')"
+        ' Each caption counts only its own voucher type. The constants sit inside quotes, so they
+        ' must hold no single quote.
+        Dim CreditWhereClause As String = "vType IN ('" & Common.GetConstant("PAYMENT") & "')"
+        Dim DebitWhereClause As String = "vType IN ('" & Common.GetConstant("RECEIPT") & "')"
 
         Dim G As New Stax.Group("VOUCHERS")
 
         If Has(Feature.Payment) Then G.Add("Payments" & GetCount("tblVoucher", CreditWhereClause), BELMEVEL.Windows.GraphicSel22.Image, Stax.Item.DisplayStyle.Text, Common.GetConstant("PAYMENT"), New EventHandler(AddressOf MenuClicked), "Pay an Employee")
         If Has(Feature.Receipt) Then G.Add("Receipts" & GetCount("tblVoucher", DebitWhereClause), BELMEVEL.Windows.GraphicSel22.Image, Stax.Item.DisplayStyle.Text, Common.GetConstant("RECEIPT"), New EventHandler(AddressOf MenuClicked))
-        If Has(Feature.Contra) Then G.Add("Contras" & GetCount("tblVoucher", CreditWhereClause), BELMEVEL.Windows.GraphicSel22.Image, Stax.Item.DisplayStyle.Text, Common.GetConstant("CONTRA"), New EventHandler(AddressOf MenuClicked))
+        If Has(Feature.Contra) Then G.Add("Contras" & GetCount("tblVoucher", "vType IN ('" & Common.GetConstant("CONTRA") & "')"), BELMEVEL.Windows.GraphicSel22.Image, Stax.Item.DisplayStyle.Text, Common.GetConstant("CONTRA"), New EventHandler(AddressOf MenuClicked))
         ' Journals get no count.
         If Has(Feature.Journal) Then G.Add("Journals", BELMEVEL.Windows.GraphicSel22.Image, Stax.Item.DisplayStyle.Text, Common.GetConstant("JOURNAL"), New EventHandler(AddressOf MenuClicked))
 
