@@ -87,13 +87,15 @@ Public Class AgentCommission
         Try
 
             dsReport = SqlHelper.ExecuteDataset(providerString, CommandType.Text, strSQL, ParamList.ToArray)
-            dbManager.Dispose()
 
             Return dsReport.Tables(0)
         Catch ex As Exception
-            ' Any failure yields Nothing with the exception discarded, so LayoutData binds
+            ' Any failure is shown to the user and yields Nothing, so LayoutData binds
             ' Nothing to the grid.
+            XtraMessageBox.Show(ex.Message)
             Return Nothing
+        Finally
+            dbManager.Dispose()
         End Try
 
 
