@@ -89,7 +89,7 @@ Public Class Attributes
 
         Dim dview As DataView = New DataView(dt, "", "ItemName", DataViewRowState.CurrentRows)
 
-        Return dview.Table()
+        Return dview.ToTable()
 
     End Function
 
@@ -101,7 +101,7 @@ Public Class Attributes
 
         Dim dview As DataView = New DataView(dt, "", "ItemName", DataViewRowState.CurrentRows)
 
-        Return dview.Table()
+        Return dview.ToTable()
 
     End Function
 
