@@ -209,7 +209,7 @@ Partial Class BaseSmartList
         Me.BarManager1.LargeImages = Nothing
         Me.BarManager1.MainMenu = Me.BarDefault
         Me.BarManager1.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemHyperLinkEdit1})
-        Me.BarManager1.StatusBar = Me.BarDefault
+        Me.BarManager1.StatusBar = Nothing
         '
         'BarDefault
         '
