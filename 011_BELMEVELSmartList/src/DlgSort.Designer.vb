@@ -89,7 +89,7 @@ Partial Friend Class DlgSort
         'ButtonClearAll
         '
         Me.ButtonClearAll.CausesValidation = False
-        Me.ButtonClearAll.Location = New System.Drawing.Point(181, 49)
+        Me.ButtonClearAll.Location = New System.Drawing.Point(100, 57)
         Me.ButtonClearAll.Name = "ButtonClearAll"
         Me.ButtonClearAll.TabIndex = 2
         Me.ButtonClearAll.Text = "Clear All"
