@@ -252,7 +252,7 @@ Public Class GridDataProvider
         ' The inner ID subquery must return at most one voucher. A second VchType 53 voucher with
         ' the same value stops the whole query with an error, and no match leaves the row out. The
         ' newest voucher IDs come first.
-        Return "select [Voucher No], Ledger, Amount, Date from Transactions where VID = (select ID from Voucher where VchType = 53 and [Month/Day(English)] = (select [Day/Month(English)] from Voucher where ID = Transactions.VID)) order by VID desc"
+        Return "select [Voucher No], Ledger, Amount, Date from Transactions where VID = (select ID from Voucher where VchType = 53 and [Month/Day(English)] = (select [Month/Day(English)] from Voucher where ID = Transactions.VID)) order by VID desc"
 
     End Function
 
