@@ -62,11 +62,12 @@ Public Class LedgerBalances
         Try
 
             dsReport = SqlHelper.ExecuteDataset(providerString, CommandType.Text, strSQL, ParamList.ToArray)
-            dbManager.Dispose()
 
             Return dsReport.Tables(0)
         Catch ex As Exception
-            Return Nothing
+            Throw
+        Finally
+            dbManager.Dispose()
         End Try
 
     End Function
