@@ -37,11 +37,12 @@ Public Class PurchaseOrderAnalysisPivot
         Try
 
             dsReport = SqlHelper.ExecuteDataset(providerString, CommandType.Text, strSQL)
-            dbManager.Dispose()
 
             Return dsReport.Tables(0)
         Catch ex As Exception
-            Return Nothing
+            Throw
+        Finally
+            dbManager.Dispose()
         End Try
 
     End Function
