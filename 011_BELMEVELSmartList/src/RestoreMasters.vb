@@ -109,7 +109,8 @@ Public Class RestoreMasters
         ' reset.
         ArrIDs = IDs.Split(",")
         For Each strId In ArrIDs
-            GetMasterType(strId).GetDeletedData().Clear()
+            Dim objMaster As IBaseEntity = GetMasterType(strId.Trim())
+            If objMaster IsNot Nothing Then objMaster.GetDeletedData().Clear()
         Next
 
         UT.ExecuteBK(sql)
@@ -120,7 +121,8 @@ Public Class RestoreMasters
         Dim dr As DataRow
 
         For Each dr In UT.GetDataTable("SELECT WindowID FROM TRestoreMaster").Rows
-            GetMasterType(dr("WindowID")).GetDeletedData.Rows.Clear()
+            Dim objMaster As IBaseEntity = GetMasterType(CStr(dr("WindowID")))
+            If objMaster IsNot Nothing Then objMaster.GetDeletedData.Rows.Clear()
         Next
 
         sql = "UPDATE TRestoreMaster " & _
