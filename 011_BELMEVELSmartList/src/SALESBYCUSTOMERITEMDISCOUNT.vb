@@ -64,11 +64,12 @@ Public Class SalesByCustomerItemDiscount
         Try
 
             dsReport = SqlHelper.ExecuteDataset(providerString, CommandType.Text, strSQL, ParamList.ToArray)
-            dbManager.Dispose()
 
             Return dsReport.Tables(0)
         Catch ex As Exception
             Return Nothing
+        Finally
+            dbManager.Dispose()
         End Try
 
 
