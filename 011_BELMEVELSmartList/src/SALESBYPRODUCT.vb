@@ -68,13 +68,13 @@ Public Class SalesByProduct
         Try
 
             dsReport = SqlHelper.ExecuteDataset(providerString, CommandType.Text, strSQL, ParamList.ToArray)
-            dbManager.Dispose()
 
             Return dsReport.Tables(0)
         Catch ex As Exception
-            ' Failures return Nothing with the exception dropped, so the grid is bound to
-            ' Nothing.
-            Return Nothing
+            ' Failures are passed on to the caller with the original exception.
+            Throw
+        Finally
+            dbManager.Dispose()
         End Try
 
 
