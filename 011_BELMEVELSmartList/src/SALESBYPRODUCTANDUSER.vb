@@ -67,9 +67,9 @@ Public Class SalesByProductAndUser
 
             Return dsReport.Tables(0)
         Catch ex As Exception
-            ' Any exception is swallowed and Nothing is returned, so Nothing is bound to the
-            ' grid.
-            Return Nothing
+            ' Any exception releases the connection and is passed on to the caller.
+            dbManager.Dispose()
+            Throw
         End Try
 
 
