@@ -62,12 +62,13 @@ Public Class SalesOrder
         Try
 
             dsReport = SqlHelper.ExecuteDataset(providerString, CommandType.Text, strSQL, ParamList.ToArray)
-            dbManager.Dispose()
 
             Return dsReport.Tables(0)
         Catch ex As Exception
             ' Returns Nothing on any exception without reporting it.
             Return Nothing
+        Finally
+            dbManager.Dispose()
         End Try
 
     End Function
