@@ -38,12 +38,13 @@ Public Class SalesOrderAnalysisPivot
         Try
 
             dsReport = SqlHelper.ExecuteDataset(providerString, CommandType.Text, strSQL)
-            dbManager.Dispose()
 
             Return dsReport.Tables(0)
         Catch ex As Exception
-            ' Any exception yields Nothing and is not reported.
-            Return Nothing
+            ' Any exception is passed on to the caller.
+            Throw
+        Finally
+            dbManager.Dispose()
         End Try
 
     End Function
