@@ -57,12 +57,13 @@ Public Class SalesPerson
         Try
 
             dsReport = SqlHelper.ExecuteDataset(providerString, CommandType.Text, strSQL, ParamList.ToArray)
-            dbManager.Dispose()
 
             Return dsReport.Tables(0)
         Catch ex As Exception
             ' Any exception returns Nothing, and the error is not reported.
             Return Nothing
+        Finally
+            dbManager.Dispose()
         End Try
 
     End Function
