@@ -59,13 +59,14 @@ Public Class SalesByCustomerItem
         Try
 
             dsReport = SqlHelper.ExecuteDataset(providerString, CommandType.Text, strSQL, ParamList.ToArray)
-            dbManager.Dispose()
 
             Return dsReport.Tables(0)
         Catch ex As Exception
             ' On any exception the caller gets Nothing, and the error is not shown or logged
             ' here.
             Return Nothing
+        Finally
+            dbManager.Dispose()
         End Try
 
 
