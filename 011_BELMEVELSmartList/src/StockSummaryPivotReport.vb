@@ -50,7 +50,8 @@ Public Class StockSummaryPivotReport
 
             Return dsReport.Tables(0)
         Catch ex As Exception
-            ' Any exception returns Nothing and is not reported.
+            ' Any exception is shown to the user and returns Nothing.
+            XtraMessageBox.Show(ex.Message, "Stock Summary - Pivot", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return Nothing
         End Try
 
@@ -68,6 +69,7 @@ Public Class StockSummaryPivotReport
         gridControl = DirectCast(control, DevExpress.XtraPivotGrid.PivotGridControl)
         ' view is passed on, but GetData does not read it.
         gridControl.DataSource = GetData(view)
+        If gridControl.DataSource Is Nothing Then Exit Sub
 
         ' Each Area is set before its AreaIndex, since the index counts positions within that
         ' area: rows are 0 item, 1 group, 2 ledger; columns are 0 voucher type, 1 date.
