@@ -35,7 +35,7 @@ Public Class StockSummaryUnitsPivotReport
         ' summary.
         strSQL = " SELECT StockItem.Stock_Item_Name, StockGroup.Stock_Group_Name, Voucher.Voucher_Type, Voucher.Date, " _
                   & " Sum(VoucherItem.Quantity_Billed) AS Quantity_Billed, Voucher.Voucher_No AS Form_No, " _
-                  & " Sum(VoucherItem.Amount) AS Amount, Voucher.Bill_No, LedgerS.Ledger_Name, Convert(decimal(18,2),Sum(VoucherItem.Amount)/Sum(VoucherItem.Quantity_Billed)) AS Rate " _
+                  & " Sum(VoucherItem.Amount) AS Amount, Voucher.Bill_No, LedgerS.Ledger_Name, Convert(decimal(18,2),Sum(VoucherItem.Amount)/NULLIF(Sum(VoucherItem.Quantity_Billed),0)) AS Rate " _
                   & " FROM ENT_Voucher AS Voucher INNER JOIN " _
                   & "  ENT_Ledger AS LedgerS ON Voucher.Ledger_GUID = LedgerS.Ledger_GUID INNER JOIN " _
                   & "  ENT_VoucherItem AS VoucherItem ON Voucher.Voucher_GUID = VoucherItem.Voucher_GUID INNER JOIN " _
@@ -57,12 +57,13 @@ Public Class StockSummaryUnitsPivotReport
 
             ' ParamList is empty; the query takes no parameters and applies no date filter.
             dsReport = SqlHelper.ExecuteDataset(providerString, CommandType.Text, strSQL, ParamList.ToArray)
-            dbManager.Dispose()
 
             Return dsReport.Tables(0)
         Catch ex As Exception
             ' Any exception returns Nothing and is not reported.
             Return Nothing
+        Finally
+            dbManager.Dispose()
         End Try
 
     End Function
