@@ -26,7 +26,7 @@ Public Class StyleConditions
     End Property
     ReadOnly Property Condition() As StyleFormatCondition
         Get
-            If Me.fcondition Is Nothing Then
+            If Me.fcondition IsNot Nothing Then
                 Return Me.fcondition
             End If
         End Get
