@@ -41,6 +41,9 @@ Public Class frmTemplateName
         If Me.UniqueIdentifier Is Nothing Then
             Console.WriteLine("Not indentified")
             Return False
+        ElseIf Me.TextEdit1.EditValue Is Nothing Then
+            WarningBox("Please enter a name for the template")
+            Return False
         Else
             Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.TemplateName = Me.TextEdit1.EditValue.ToString
