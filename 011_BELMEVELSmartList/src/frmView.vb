@@ -184,6 +184,7 @@ Public Class frmView
 
     Private Sub DataTree_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
+        If tv.SelectedNode Is Nothing Then Return
         Select Case tv.SelectedNode.Level
             Case 1 ' company 
                 populateGrid(tv.SelectedNode) ' select all lines associated with this company 
