@@ -94,9 +94,9 @@ Partial Public Class GridContainerNew : Implements IDisposable
         If Not Me.disposedValue Then
             If disposing Then
                 ' Releasing the managed resources.
-                If Not (gridControl1 Is Nothing) Then gridControl1 = Nothing
-                If Not (gridControl2 Is Nothing) Then gridControl2 = Nothing
-                If Not (gridControl3 Is Nothing) Then gridControl3 = Nothing
+                If Not (gridControl1 Is Nothing) Then gridControl1.Dispose() : gridControl1 = Nothing
+                If Not (gridControl2 Is Nothing) Then gridControl2.Dispose() : gridControl2 = Nothing
+                If Not (gridControl3 Is Nothing) Then gridControl3.Dispose() : gridControl3 = Nothing
 
             End If
         End If
@@ -207,7 +207,7 @@ Partial Public Class GridContainerNew : Implements IDisposable
         tmarginY = (CDec(mht("topmargin")) / 254) * fY
 
         pd.Voucher_PageMargins = New Printing.Margins(CInt(lmarginX), CInt(rmarginX), _
-        CInt(tmarginX), CInt(bmarginY))
+        CInt(tmarginY), CInt(bmarginY))
     End Sub
 
     Friend Sub PageSetup()
@@ -358,8 +358,9 @@ Partial Public Class GridContainerNew : Implements IDisposable
         ApplyInvoiceTemplatesForDirectPrint()
 
         If pd.voucherHeight > 0 Then
-            Dim frm1 As New frmCustomPageHeight
-            Dim res As DialogResult = frm1.ShowDialog()
+            Using frm1 As New frmCustomPageHeight
+                Dim res As DialogResult = frm1.ShowDialog()
+            End Using
         End If
 
         ApplyTemplatesEorExtraCopies(aTi(1))
@@ -551,7 +552,7 @@ Partial Public Class GridContainerNew : Implements IDisposable
             pd.DefaultPageSettings.PrinterResolution.Y = CInt(CType(aTi(DTI), TemplateInfo)("PrintZoom").Value)
         End If
 
-        Dim grd As GridControlNew = gridControl3
+        Dim grd As Syncfusion.Windows.Forms.Grid.GridControl = gridControl3
         If grd Is Nothing Then Exit Sub
         grd.Controls.Clear()
 
@@ -584,6 +585,7 @@ Partial Public Class GridContainerNew : Implements IDisposable
         Dim bndp As New UtilityLibForms.NetworkDrives.ByteOutputNetworkDriveProvider()
         Dim driveMappedResult As Int32 = bndp.MapDrive(printer)
         If driveMappedResult <> 0 Then
+            Try
             Dim svg = String.Empty
             Dim ev As New PrintGridDocEventArgs
             ev.PageDomDocument = Factory.PrintDocumentDom
@@ -619,8 +621,10 @@ Partial Public Class GridContainerNew : Implements IDisposable
             DOSUTILITYLib.DosUtility.selectCartimex()
             DOSUTILITYLib.DosUtility.print(PrintGridDoc.CleanSVG(ev.PageDomDocument))
             DOSUTILITYLib.DosUtility.selectCartimex()
-            bndp.Unmap()
             Return True
+            Finally
+                bndp.Unmap()
+            End Try
         End If
         Return False
     End Function
@@ -633,9 +637,9 @@ Partial Public Class GridContainerNew : Implements IDisposable
         printDialog.Document = doc
         printDialog.AllowSomePages = True
 
-        printDialog.Document = pd
+        printDialog.Document = doc
         If printDialog.ShowDialog() = DialogResult.OK Then
-            pd.Print()
+            doc.Print()
         End If
 
     End Sub
