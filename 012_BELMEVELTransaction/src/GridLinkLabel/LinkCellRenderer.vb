@@ -52,8 +52,8 @@ Namespace GridLinkLabel
         ''' <param name="colIndex">The column index of the cell whose needs to be rendered.</param>
         ''' <param name="style">Grid style info for the cell</param>
         Protected Overrides Sub OnDraw(ByVal g As System.Drawing.Graphics, ByVal clientRectangle As System.Drawing.Rectangle, ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal style As Syncfusion.Windows.Forms.Grid.GridStyleInfo)
-            ' Both drawing paths share the same logic through Draw.
-            Me.Draw(g, clientRectangle, rowIndex, colIndex, style)
+            ' The base content drawing is used here; Draw handles the multi-line path.
+            MyBase.OnDraw(g, clientRectangle, rowIndex, colIndex, style)
         End Sub
 
         Public Overrides Sub Draw(ByVal g As Graphics, ByVal cellRectangle As Rectangle, ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal style As Syncfusion.Windows.Forms.Grid.GridStyleInfo)
@@ -83,7 +83,9 @@ Namespace GridLinkLabel
             Dim BG As Color = style.BackColor
 
             ' The background is filled first because this path skips the base painting.
-            g.FillRectangle(New SolidBrush(BG), cellRectangle)
+            Using bgBrush As New SolidBrush(BG)
+                g.FillRectangle(bgBrush, cellRectangle)
+            End Using
             ' If any side has a border style, a flat border is drawn on all four sides, one pixel
             ' inside the cell.
             If style.Borders.Top.Style <> GridBorderStyle.None _
@@ -105,7 +107,7 @@ Namespace GridLinkLabel
 
             ' A fixed underlined Arial 8 in black is used. The style's font and text colour do not
             ' apply to these lines.
-            Dim fntHyperLink As New Font(New System.Drawing.FontFamily("Arial"), 8, System.Drawing.FontStyle.Underline)
+            Dim fntHyperLink As New Font("Arial", 8, System.Drawing.FontStyle.Underline)
             ' Lines are indented 5 pixels from the left and start at the cell top with no padding.
             Dim X As Integer = cellRectangle.Left + 5
             Dim Y As Integer = cellRectangle.Top
@@ -115,6 +117,8 @@ Namespace GridLinkLabel
                 Y += LineHeight
             Next
 
+            fntHyperLink.Dispose()
+            brs.Dispose()
             Return
         End Sub
 
