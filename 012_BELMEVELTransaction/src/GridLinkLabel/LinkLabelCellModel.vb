@@ -26,7 +26,7 @@ Namespace GridLinkLabel
         End Sub
 
         Public Sub New(ByVal grid As GridModel)
-            MyBase.New(Nothing)
+            MyBase.New(grid)
         End Sub
 
         ''' <summary>
