@@ -19,6 +19,7 @@ Public Class BorderLabel
     Private mBorderColor As Color
 
     Public Sub New()
+        AddHandler Me.Paint, AddressOf BorderLabel_Paint
     End Sub
 
     <Category("Appearance")> _
@@ -80,12 +81,13 @@ Public Class BorderPanel
     End Property
 
     Private Sub BorderLabel_Paint(ByVal sender As Object, ByVal e As PaintEventArgs)
-        ControlPaint.DrawBorder3D(e.Graphics, e.ClipRectangle, Border3DStyle.Flat, mBorders)
+        ControlPaint.DrawBorder3D(e.Graphics, Me.ClientRectangle, Border3DStyle.Flat, mBorders)
     End Sub
 
     Public Sub New()
         Me.BorderSides = Border3DSide.All
         Me.BorderColor = KeyColor
+        AddHandler Me.Paint, AddressOf BorderLabel_Paint
     End Sub
 
 End Class
@@ -126,12 +128,13 @@ Public Class FlowLayoutBorderPanel
     End Property
 
     Private Sub BorderLabel_Paint(ByVal sender As Object, ByVal e As PaintEventArgs)
-        ControlPaint.DrawBorder3D(e.Graphics, e.ClipRectangle, Border3DStyle.Flat, mBorders)
+        ControlPaint.DrawBorder3D(e.Graphics, Me.ClientRectangle, Border3DStyle.Flat, mBorders)
     End Sub
 
     Public Sub New()
         Me.BorderSides = Border3DSide.All
         Me.BorderColor = KeyColor
+        AddHandler Me.Paint, AddressOf BorderLabel_Paint
     End Sub
 
 End Class
@@ -148,6 +151,7 @@ Public Class NoTabstopLinkLabel
 
     Private bMouseHover As Boolean
     Private clrForeColor As Color
+    Private mOwnFont As Font
 
     Private mLinkColor As Color
     Public Property LinkColor() As Color
@@ -173,10 +177,14 @@ Public Class NoTabstopLinkLabel
 
         ' Only the underline style is set. Bold or italic from the current font is not carried
         ' over.
+        Dim fntOld As Font = Me.Font
         Me.Font = New Font(Me.Font.FontFamily, Me.Font.Size, FontStyle.Underline)
+        If fntOld Is mOwnFont Then fntOld.Dispose()
+        mOwnFont = Me.Font
         Me.Cursor = Cursors.Hand
 
         clrForeColor = Me.ForeColor
+        If Not mLinkColor.IsEmpty Then Me.ForeColor = mLinkColor
 
     End Sub
 
@@ -186,7 +194,10 @@ Public Class NoTabstopLinkLabel
 
         bMouseHover = False
 
+        Dim fntOld As Font = Me.Font
         Me.Font = New Font(Me.Font.FontFamily, Me.Font.Size, FontStyle.Regular)
+        If fntOld Is mOwnFont Then fntOld.Dispose()
+        mOwnFont = Me.Font
         Me.Cursor = Cursors.Arrow
 
         Me.ForeColor = clrForeColor
