@@ -104,12 +104,12 @@ Public Class MemorizeDocument
 		Me.dtpStartDate.Focus()
 
 		' Checked before any value is copied, so an empty name is never saved.
-		If String.IsNullOrEmpty(txtDocumentName.Text) Then
+		If String.IsNullOrEmpty(Trim(txtDocumentName.Text)) Then
 			LoadMsgBox.ShowDialog(LoadMsgBox.GetMessage("S42"))
 			Exit Sub
 		End If
 
-		If Me.cboHowOften.SelectedText Is Nothing Then
+		If String.IsNullOrEmpty(Me.cboHowOften.Text) Then
 			LoadMsgBox.ShowDialog(LoadMsgBox.GetMessage("S43"))
 			Exit Sub
 		End If
@@ -144,7 +144,7 @@ Public Class MemorizeDocument
 
 	Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyCode As System.Windows.Forms.Keys) As Boolean
         ' This dialog handles only the reset shortcut. Other keys go on to ProcessDialogKey.
-        If Shortcut.ResetToolbarsAndWindows = (CInt(keyCode) Or Keys.KeyCode) Then
+        If Shortcut.ResetToolbarsAndWindows = CInt(keyCode) Then
 			Get_Shortcut_Keys(CInt(keyCode))
 			Return True
 		End If
