@@ -3,6 +3,10 @@ Partial Class frmExciseStockRegister
 #Region " Windows Form Designer generated code "
 
     Protected Overrides Sub Dispose(ByVal Disposing As Boolean)
+        If Disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(Disposing)
     End Sub
 
     'Required by the Windows Form Designer
