@@ -2,6 +2,10 @@ Partial Class frmStockQueryReport
     Inherits BELMEVEL.Reports.BaseReports
 
     Protected Overrides Sub Dispose(ByVal Disposing As Boolean)
+        If Disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(Disposing)
     End Sub
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Public WithEvents Grd As GridExtensions.MyGridControl
