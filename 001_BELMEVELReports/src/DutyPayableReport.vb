@@ -21,6 +21,7 @@ Public Class DutyPayableReport
         ' The dialog result is not checked, so the options are read back from the form even when
         ' the dialog is cancelled.
         Me.DisplayOptions = frm.DisplayOptions
+        frm.Dispose()
     End Sub
 
     ''' <summary>
