@@ -294,6 +294,17 @@ Partial Public Class InventoryReportsTests
                  End Sub)
     End Sub
     <Fact>
+    Public Sub StockSummaryValuesAtAverageCostAgainWhenTheMethodIsSetBackToNone()
+        WithMain(Sub(main)
+                     Dim report As Form = Open("StockSummaryNew")
+                     Dim gt As GridExtensions.MyGridControl = CType(Field(report, "grdGT"), GridExtensions.MyGridControl)
+                     Customize(main, Sub(dlg) CType(Field(dlg, "cboValuation"), BELMEVEL.UI.Controls.AutoCompleteCombo).Text = "FIFO Cost")
+                     Assert.Equal(2360D, CDec(gt.Float(0, 9)))
+                     Customize(main, Sub(dlg) CType(Field(dlg, "cboValuation"), BELMEVEL.UI.Controls.AutoCompleteCombo).Text = "None")
+                     Assert.Equal(2340D, Math.Round(CDec(gt.Float(0, 9)), 2))
+                 End Sub)
+    End Sub
+    <Fact>
     Public Sub PhysicalStockWorksheetListsTheBookStockToCount()
         WithMain(Sub(main)
                      Dim report As Form = Open("PhysicalStockWorksheet")
