@@ -25,6 +25,20 @@ Partial Public Class AccountReportsTests
     End Sub
 
     <Fact>
+    Public Sub BalanceSheetF12ShowsPercentUntickedAsLeftLastTimeInTheVerticalForm()
+        Dim shown As Boolean = True
+        WithMain(Sub(main)
+                     Open("BalanceSheet")
+                     Customize(main, Sub(dlg)
+                                         CType(Field(dlg, "chkVertical"), CheckBox).Checked = True
+                                         CType(Field(dlg, "chkPercent"), CheckBox).Checked = False
+                                     End Sub)
+                     Customize(main, Sub(dlg) shown = CType(Field(dlg, "chkPercent"), CheckBox).Checked)
+                 End Sub)
+        Assert.False(shown)
+    End Sub
+
+    <Fact>
     Public Sub CostCentreMonthlySummaryOptionsShowTheOptionsTheyAreGiven()
         WithMain(Sub(main)
                      Using dlg As New DlgCRCCMontlySummary(New ParamCCMonthly With {.CostCentre = ""}, "")
