@@ -233,7 +233,7 @@ Imports bp = BELMEVEL.BusinessParty
     End Function
     ''' <summary>
     ''' Splits the period into seven-day weeks from PeriodStartDate. The loop ends only because
-    ''' FillWeekData moves dtTemp forward through ByRef. A period whose start is not before its end
+    ''' FillWeekData moves dtTemp forward through ByRef. A period whose start is after its end
     ''' yields an empty collection.
     ''' </summary>
     Private Function GetWeekDataNew() As MonthlyCashFlowRowCollection
@@ -246,7 +246,7 @@ Imports bp = BELMEVEL.BusinessParty
         Dim dtTempEndDt As Date
         dtTemp = Options.PeriodStartDate
         dtTempEndDt = Options.PeriodStartDate.AddDays(6)
-        While dtTemp < Options.PeriodEndDate
+        While dtTemp <= Options.PeriodEndDate
             Row = FillWeekData(iAmountCol, dtTemp, dtTempEndDt)
             FillAmount(iAmountCol, iStep, Row)
             coll.Add(Row)
