@@ -79,6 +79,14 @@ Public Class PayrollMoreTests
     End Sub
 
     <Fact>
+    Public Sub TheMasterListsShowTheAllowanceTypes()
+        db.Execute("HomeCo", "INSERT INTO PaymentHeads (Name, PrintName, HeadType) VALUES ('Washing Allowance', 'Washing', 0)")
+        Dim heads As DataTable = Nothing
+        PayrollGalleryTests.InMain(Sub(main) heads = ShowList(OpenFromGallery(main, "Master Lists"), "Allowance Types"))
+        Assert.Equal(1, heads.Select("Allowance = 'Washing Allowance'").Length)
+    End Sub
+
+    <Fact>
     Public Sub PayrollSettingsAreSavedAndShownAgain()
         Dim shownAgain As String = Nothing
         PayrollGalleryTests.InMain(Sub(main)
