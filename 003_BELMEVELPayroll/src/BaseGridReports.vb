@@ -168,7 +168,7 @@ Imports Common.Payroll.Forms
     End Sub
     ''' <summary>
     ''' Runs before the focused child control sees the key, so F5 refreshes whatever control has
-    ''' focus. Returning the default False lets the key continue through normal processing.
+    ''' focus. The key then goes on to the base, which handles the form's shortcuts.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey( _
     ByRef msg As System.Windows.Forms.Message, _
@@ -181,6 +181,7 @@ Imports Common.Payroll.Forms
 
 
         End Select
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     Private Sub UpdateDataSource()
         ' This local shadows the field of the same name, so the field is never changed here.
