@@ -159,11 +159,11 @@ Partial Friend Class frmAttendanceEmployeeWise
     End Sub
 
     ''' <summary>
-    ''' Returning False reports the key as not handled here, so Windows Forms keeps passing it on to
-    ''' the focused control.
+    ''' The base handles the form's shortcuts; a key it does not handle goes on to the focused
+    ''' control.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
-        Return False
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
 #End Region
