@@ -2,6 +2,12 @@ Partial Class frmMonthlyAttendanceNew
     Inherits DevExpress.XtraEditors.XtraForm
 
     Protected Overrides Sub Dispose(ByVal Disposing As Boolean)
+        If Disposing Then
+            If Not components Is Nothing Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(Disposing)
     End Sub
 
     Private components As System.ComponentModel.IContainer
