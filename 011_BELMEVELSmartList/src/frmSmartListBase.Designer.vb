@@ -179,7 +179,7 @@ Partial Class frmSmartListBase
         Me.BarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.BarButtonSave1, Me.BarButtonPrint1, Me.BarButtonPreview1, Me.BarSubExport1, Me.BarButtonItem14, Me.BarButtonItem15, Me.BarButtonItem16, Me.BarButtonItem19, Me.BarButtonColumnChooser1, Me.BarButtonFilter1, Me.BarButtonItem22, Me.BarButtonFullExpand1, Me.BarButtonFullCollapse1, Me.BarButtonRefresh, Me.BarButtonClose1, Me.BarButtonItem27, Me.BarButtonItem28, Me.BarSubItem5, Me.BarSubItem6, Me.BarButtonItem29, Me.BarButtonItem30, Me.BarButtonItem17, Me.BarButtonItem18})
         Me.BarManager1.MainMenu = Me.BarDefault
         Me.BarManager1.MaxItemId = 30
-        Me.BarManager1.StatusBar = Me.BarDefault
+        Me.BarManager1.StatusBar = Nothing
         '
         'BarDefault
         '
