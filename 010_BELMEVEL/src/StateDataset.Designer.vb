@@ -44,6 +44,12 @@ Public Class StateDataset
         If (Me.DetermineSchemaSerializationMode(info, context) = Global.System.Data.SchemaSerializationMode.IncludeSchema) Then
             Dim ds As Global.System.Data.DataSet = New Global.System.Data.DataSet()
             ds.ReadXmlSchema(New Global.System.Xml.XmlTextReader(New Global.System.IO.StringReader(strSchema)))
+            If (Not (ds.Tables("dataroot")) Is Nothing) Then
+                MyBase.Tables.Add(New datarootDataTable(ds.Tables("dataroot")))
+            End If
+            If (Not (ds.Tables("row")) Is Nothing) Then
+                MyBase.Tables.Add(New rowDataTable(ds.Tables("row")))
+            End If
             Me.DataSetName = ds.DataSetName
             Me.Prefix = ds.Prefix
             Me.Namespace = ds.Namespace
@@ -138,6 +144,12 @@ Public Class StateDataset
             Me.Reset
             Dim ds As Global.System.Data.DataSet = New Global.System.Data.DataSet()
             ds.ReadXml(reader)
+            If (Not (ds.Tables("dataroot")) Is Nothing) Then
+                MyBase.Tables.Add(New datarootDataTable(ds.Tables("dataroot")))
+            End If
+            If (Not (ds.Tables("row")) Is Nothing) Then
+                MyBase.Tables.Add(New rowDataTable(ds.Tables("row")))
+            End If
             Me.DataSetName = ds.DataSetName
             Me.Prefix = ds.Prefix
             Me.Namespace = ds.Namespace
