@@ -44,6 +44,12 @@ Public Class ExciseTrdRG23DDataSet
         If (Me.DetermineSchemaSerializationMode(info, context) = Global.System.Data.SchemaSerializationMode.IncludeSchema) Then
             Dim ds As Global.System.Data.DataSet = New Global.System.Data.DataSet()
             ds.ReadXmlSchema(New Global.System.Xml.XmlTextReader(New Global.System.IO.StringReader(strSchema)))
+            If (Not (ds.Tables("Parent")) Is Nothing) Then
+                MyBase.Tables.Add(New ParentDataTable(ds.Tables("Parent")))
+            End If
+            If (Not (ds.Tables("Child")) Is Nothing) Then
+                MyBase.Tables.Add(New ChildDataTable(ds.Tables("Child")))
+            End If
             Me.DataSetName = ds.DataSetName
             Me.Prefix = ds.Prefix
             Me.Namespace = ds.Namespace
@@ -138,6 +144,12 @@ Public Class ExciseTrdRG23DDataSet
             Me.Reset
             Dim ds As Global.System.Data.DataSet = New Global.System.Data.DataSet()
             ds.ReadXml(reader)
+            If (Not (ds.Tables("Parent")) Is Nothing) Then
+                MyBase.Tables.Add(New ParentDataTable(ds.Tables("Parent")))
+            End If
+            If (Not (ds.Tables("Child")) Is Nothing) Then
+                MyBase.Tables.Add(New ChildDataTable(ds.Tables("Child")))
+            End If
             Me.DataSetName = ds.DataSetName
             Me.Prefix = ds.Prefix
             Me.Namespace = ds.Namespace
