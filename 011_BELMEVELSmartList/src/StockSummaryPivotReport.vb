@@ -46,13 +46,14 @@ Public Class StockSummaryPivotReport
         Try
 
             dsReport = SqlHelper.ExecuteDataset(providerString, CommandType.Text, strSQL, ParamList.ToArray)
-            dbManager.Dispose()
 
             Return dsReport.Tables(0)
         Catch ex As Exception
             ' Any exception is shown to the user and returns Nothing.
             XtraMessageBox.Show(ex.Message, "Stock Summary - Pivot", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return Nothing
+        Finally
+            dbManager.Dispose()
         End Try
 
     End Function
