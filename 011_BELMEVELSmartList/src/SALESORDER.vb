@@ -65,8 +65,8 @@ Public Class SalesOrder
 
             Return dsReport.Tables(0)
         Catch ex As Exception
-            ' Returns Nothing on any exception without reporting it.
-            Return Nothing
+            ' Any exception is passed on to the caller.
+            Throw
         Finally
             dbManager.Dispose()
         End Try
