@@ -68,8 +68,8 @@ Public Class SalesPayment
 
             Return dsReport.Tables(0)
         Catch ex As Exception
-            ' Any exception returns Nothing, and the error is discarded.
-            Return Nothing
+            ' Any exception is passed on to the caller.
+            Throw
         Finally
             dbManager.Dispose()
         End Try
