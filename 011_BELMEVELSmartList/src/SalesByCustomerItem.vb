@@ -62,9 +62,8 @@ Public Class SalesByCustomerItem
 
             Return dsReport.Tables(0)
         Catch ex As Exception
-            ' On any exception the caller gets Nothing, and the error is not shown or logged
-            ' here.
-            Return Nothing
+            ' Any exception is passed on to the caller.
+            Throw
         Finally
             dbManager.Dispose()
         End Try
