@@ -67,7 +67,7 @@ Public Class SalesByCustomerItemDiscount
 
             Return dsReport.Tables(0)
         Catch ex As Exception
-            Return Nothing
+            Throw
         Finally
             dbManager.Dispose()
         End Try
