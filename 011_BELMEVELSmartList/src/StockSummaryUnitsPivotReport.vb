@@ -60,8 +60,8 @@ Public Class StockSummaryUnitsPivotReport
 
             Return dsReport.Tables(0)
         Catch ex As Exception
-            ' Any exception returns Nothing and is not reported.
-            Return Nothing
+            ' Any exception is passed on to the caller.
+            Throw
         Finally
             dbManager.Dispose()
         End Try
