@@ -39,9 +39,8 @@ Public Class Attributes
             dtView = GetDataTableForWithoutTrackingNumber(dtAttribute)
 
         Catch ex As Exception
-            ' On any exception this returns Nothing, and dtAttribute keeps whatever it held
-            ' before, possibly Nothing.
-            Return Nothing
+            ' Any exception is passed on to the caller.
+            Throw
         End Try
 
 
