@@ -106,13 +106,13 @@ Public Class MemorizedDocumentList
 
 	Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyCode As System.Windows.Forms.Keys) As Boolean
         ' A match runs the handler and returns True, so the key is not passed on.
-        If (Shortcut.AccessMemoDetails = (CInt(keyCode) Or Keys.KeyCode)) Then
+        If (Shortcut.AccessMemoDetails = CInt(keyCode)) Then
 			EditMemorizeDocumentToolStripMenuItem_Click(Nothing, Nothing)
 			Return True
-        ElseIf (Shortcut.DeleteMemoDetails = (CInt(keyCode) Or Keys.KeyCode)) Then
+        ElseIf (Shortcut.DeleteMemoDetails = CInt(keyCode)) Then
 			DeleteMemorizedDocumentToolStripMenuItem_Click(Nothing, Nothing)
 			Return True
-        ElseIf (Shortcut.ResetToolbarsAndWindows = (CInt(keyCode) Or Keys.KeyCode)) Then
+        ElseIf (Shortcut.ResetToolbarsAndWindows = CInt(keyCode)) Then
 			Get_Shortcut_Keys(CInt(keyCode))
 			Return True
 		End If
