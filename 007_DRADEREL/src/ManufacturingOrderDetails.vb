@@ -112,7 +112,7 @@ Public Class ManufacturingOrderDetails
         s.Append(" ExpiryDays=" & Quote(Encode(Me.ExpiryDays)))
         s.Append(" OrderNumber=" & Quote(Encode(Me.OrderNumber)))
         s.Append(" ProjectID=" & Quote(Encode(Me.ProjectID)))
-        s.Append(" Quantity=" & Quote(Encode(Me.Quantity)))
+        s.Append(" Quantity=" & Quote(Encode(Me.Quantity.ToString(System.Globalization.CultureInfo.InvariantCulture))))
         s.Append(" RoutingID=" & Quote(Encode(Me.RoutingID)))
         s.Append(" StockItemID=" & Quote(Encode(Me.StockItemID)))
         ' Status goes through Encode like the other values; LoadXML reads it back as an integer.
