@@ -32,9 +32,9 @@ Imports BELMEVEL
     End Property
 
     Public Overrides Function GetXML() As String
-        ' Value goes in as element text unchanged. A Nothing Value gives an empty element, e.g.
-        ' <City></City>.
-        Return "<" & sTagName & ">" & Value & "</" & sTagName & ">"
+        ' Value goes in as element text with XML special characters escaped. A Nothing Value gives
+        ' an empty element, e.g. <City></City>.
+        Return "<" & sTagName & ">" & Encode(Value) & "</" & sTagName & ">"
     End Function
 
     Public Overrides Function LoadXML(ByVal nav As System.Xml.XPath.XPathNavigator, _
