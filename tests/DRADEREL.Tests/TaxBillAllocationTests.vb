@@ -53,4 +53,13 @@ Public Class TaxBillAllocationTests
         Assert.Equal("Invalid amount value", loaded.ValidationErrorEventText)
     End Sub
 
+    <Fact>
+    Public Sub TheServiceTaxAndCessAreTakenOutOfAnAmountThatIncludesThem()
+        Dim allocation As New TaxBillAllocation("TBA")
+
+        allocation.CalculateServiceTaxCess(1125D, 10D, 2.5D, "Dr")
+
+        Assert.Equal(1000D, allocation.Amount)
+    End Sub
+
 End Class
