@@ -20,9 +20,11 @@ namespace BELMEVEL.Reports.Collection.MonthlySummary
 
             System.IO.MemoryStream stream = new System.IO.MemoryStream();
 
-            XmlSerializer serializer = new XmlSerializer(this.GetType());
+            System.Type[] rowTypes = this.ConvertAll<System.Type>(delegate(IMonthlyRow r) { return r.GetType(); }).ToArray();
 
-            serializer.Serialize(stream, this);
+            XmlSerializer serializer = new XmlSerializer(typeof(object[]), rowTypes);
+
+            serializer.Serialize(stream, this.ToArray());
 
             StringBuilder s = new StringBuilder();
 
