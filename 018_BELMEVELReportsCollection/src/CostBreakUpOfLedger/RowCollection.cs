@@ -22,9 +22,11 @@ namespace BELMEVEL.Reports.Collection.CostBreakUpOfLedger
 
             System.IO.MemoryStream stream = new System.IO.MemoryStream();
 
-            XmlSerializer serializer = new XmlSerializer(this.GetType());
+            System.Type[] rowTypes = this.ConvertAll<System.Type>(delegate(IRow r) { return r.GetType(); }).ToArray();
 
-            serializer.Serialize(stream, this);
+            XmlSerializer serializer = new XmlSerializer(typeof(object[]), rowTypes);
+
+            serializer.Serialize(stream, this.ToArray());
 
             StringBuilder s = new StringBuilder();
 
