@@ -61,8 +61,6 @@ namespace BELMEVEL.Reports.Collection.ServiceTaxPayables
 
         public override string ToString()
         {
-            // Bytes are decoded as ASCII, so any non-ASCII character in Abbr, VoucherNo or OrderNo
-            // comes out as '?' in the returned text.
             System.IO.MemoryStream stream = new System.IO.MemoryStream();
 
             XmlSerializer serializer = new XmlSerializer(this.GetType());
@@ -71,7 +69,7 @@ namespace BELMEVEL.Reports.Collection.ServiceTaxPayables
 
             byte[] arr = stream.ToArray();
 
-            return ASCIIEncoding.ASCII.GetString(arr);
+            return new System.IO.StreamReader(new System.IO.MemoryStream(arr), Encoding.UTF8, true).ReadToEnd();
         }
     }
 }
