@@ -74,8 +74,7 @@ namespace BELMEVEL.Reports.Collection.ExciseMfg.FormEr5
         }
 
         /// <summary>
-        /// Renders only this row as XML text. Because the bytes are decoded as ASCII, non-ASCII
-        /// descriptions come out as '?'.
+        /// Renders only this row as XML text.
         /// </summary>
         public override string ToString()
         {
@@ -88,7 +87,7 @@ namespace BELMEVEL.Reports.Collection.ExciseMfg.FormEr5
 
             byte[] arr = stream.ToArray();
 
-            return ASCIIEncoding.ASCII.GetString(arr);
+            return new System.IO.StreamReader(new System.IO.MemoryStream(arr), Encoding.UTF8, true).ReadToEnd();
 
         }
 
