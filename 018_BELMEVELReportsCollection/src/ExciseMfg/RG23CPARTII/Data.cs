@@ -273,7 +273,7 @@ namespace BELMEVEL.Reports.Collection.ExciseMfg.RG23CPARTII
 
                                     byte[] itemarr = stream1.ToArray();
 
-                                    s.Append(ASCIIEncoding.ASCII.GetString(itemarr));
+                                    s.Append(new System.IO.StreamReader(new System.IO.MemoryStream(itemarr), Encoding.UTF8, true).ReadToEnd());
 
                                 }
 
@@ -283,8 +283,8 @@ namespace BELMEVEL.Reports.Collection.ExciseMfg.RG23CPARTII
             byte[] arr = stream.ToArray();
 
             // Header XML comes first and the rows follow, each with its own XML declaration, so
-            // the text holds several documents. Non-ASCII text becomes '?'.
-            return ASCIIEncoding.ASCII.GetString(arr) + s.ToString();
+            // the text holds several documents.
+            return new System.IO.StreamReader(new System.IO.MemoryStream(arr), Encoding.UTF8, true).ReadToEnd() + s.ToString();
 
         }
         #endregion
