@@ -45,7 +45,7 @@ namespace BELMEVEL.Reports.Collection.MonthlySummary
 
                                 byte[] itemarr = stream1.ToArray();
 
-                                s.Append(ASCIIEncoding.ASCII.GetString(itemarr));
+                                s.Append(new System.IO.StreamReader(new System.IO.MemoryStream(itemarr), Encoding.UTF8, true).ReadToEnd());
 
                             }
 
@@ -58,7 +58,7 @@ namespace BELMEVEL.Reports.Collection.MonthlySummary
             // The collection document comes first and the row documents follow, each with its own
             // XML declaration, so the result is not a single well-formed document. An empty
             // collection yields only the collection part.
-            return ASCIIEncoding.ASCII.GetString(arr) + s.ToString();
+            return new System.IO.StreamReader(new System.IO.MemoryStream(arr), Encoding.UTF8, true).ReadToEnd() + s.ToString();
 
         }
         #endregion
