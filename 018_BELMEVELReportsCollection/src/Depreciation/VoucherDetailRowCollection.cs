@@ -44,7 +44,7 @@ namespace BELMEVEL.Reports.Collection.Depreciation
 
                                 byte[] itemarr = stream1.ToArray();
 
-                                s.Append(ASCIIEncoding.ASCII.GetString(itemarr));
+                                s.Append(new System.IO.StreamReader(new System.IO.MemoryStream(itemarr), Encoding.UTF8, true).ReadToEnd());
 
                             }
 
@@ -56,7 +56,7 @@ namespace BELMEVEL.Reports.Collection.Depreciation
 
             // The documents are joined without a root element, so the text cannot be parsed as a
             // single XML document.
-            return ASCIIEncoding.ASCII.GetString(arr) + s.ToString();
+            return new System.IO.StreamReader(new System.IO.MemoryStream(arr), Encoding.UTF8, true).ReadToEnd() + s.ToString();
 
         }
     }
