@@ -43,7 +43,7 @@ namespace BELMEVEL.Reports.Collection.DayBook
 
                                 byte[] itemarr = stream1.ToArray();
 
-                                s.Append(ASCIIEncoding.ASCII.GetString(itemarr));
+                                s.Append(new System.IO.StreamReader(new System.IO.MemoryStream(itemarr), Encoding.UTF8, true).ReadToEnd());
 
                             }
 
@@ -53,9 +53,8 @@ namespace BELMEVEL.Reports.Collection.DayBook
 
             byte[] arr = stream.ToArray();
 
-            // Collection first, then the rows in list order. Non-ASCII characters are lost through
-            // the ASCII decoding.
-            return ASCIIEncoding.ASCII.GetString(arr) + s.ToString();
+            // Collection first, then the rows in list order.
+            return new System.IO.StreamReader(new System.IO.MemoryStream(arr), Encoding.UTF8, true).ReadToEnd() + s.ToString();
 
         }
     }
