@@ -37,15 +37,14 @@ namespace BELMEVEL.Reports.Collection.ExciseTrading.ExciseTradingRG23D
 
                                 rowSerializer.Serialize(rowStream, item);
 
-                                s.Append(ASCIIEncoding.ASCII.GetString(rowStream.ToArray()));
+                                s.Append(new System.IO.StreamReader(new System.IO.MemoryStream(rowStream.ToArray()), Encoding.UTF8, true).ReadToEnd());
                             }
                         );
 
             byte[] arr = stream.ToArray();
 
-            // The collection part comes before the row parts, and the ASCII decoding turns
-            // non-ASCII text into '?'.
-            return ASCIIEncoding.ASCII.GetString(arr) + s.ToString();
+            // The collection part comes before the row parts.
+            return new System.IO.StreamReader(new System.IO.MemoryStream(arr), Encoding.UTF8, true).ReadToEnd() + s.ToString();
         }
         #endregion
     }
