@@ -167,8 +167,7 @@ namespace BELMEVEL.Reports.Collection.SerialNumberDetails
   
 
         /// <summary>
-        /// Renders this row as XML text. The serializer writes UTF-8 bytes but they are decoded as
-        /// ASCII, so non-ASCII narration, names or addresses become '?'.
+        /// Renders this row as XML text.
         /// </summary>
         public override string ToString()
         {
@@ -180,7 +179,7 @@ namespace BELMEVEL.Reports.Collection.SerialNumberDetails
 
             byte[] arr = stream.ToArray();
 
-            return ASCIIEncoding.ASCII.GetString(arr);
+            return new System.IO.StreamReader(new System.IO.MemoryStream(arr), Encoding.UTF8, true).ReadToEnd();
         }
         
 
