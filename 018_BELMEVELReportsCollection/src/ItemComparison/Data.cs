@@ -59,7 +59,7 @@ namespace BELMEVEL.Reports.Collection.ItemComparison
 
                                     byte[] itemarr = stream1.ToArray();
 
-                                    s.Append(ASCIIEncoding.ASCII.GetString(itemarr));
+                                    s.Append(new System.IO.StreamReader(new System.IO.MemoryStream(itemarr), Encoding.UTF8, true).ReadToEnd());
 
                                 }
 
@@ -69,8 +69,8 @@ namespace BELMEVEL.Reports.Collection.ItemComparison
             byte[] arr = stream.ToArray();
 
             // Object XML first, then the row documents back to back, each with its own
-            // declaration. Non-ASCII text comes out as '?'.
-            return ASCIIEncoding.ASCII.GetString(arr) + s.ToString();
+            // declaration.
+            return new System.IO.StreamReader(new System.IO.MemoryStream(arr), Encoding.UTF8, true).ReadToEnd() + s.ToString();
 
         }
         #endregion
