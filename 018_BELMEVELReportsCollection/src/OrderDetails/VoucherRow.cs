@@ -191,7 +191,10 @@ namespace BELMEVEL.Reports.Collection.OrderDetails
 
         public int CompareTo(object obj)
         {
-            return -1;
+            VoucherRow other = obj as VoucherRow;
+            if (other == null)
+                return 1;
+            return mVoucherDate.CompareTo(other.mVoucherDate);
         }
         #endregion
     }
