@@ -39,8 +39,10 @@ namespace Landevel.UI
         {
             // On validation the whole text is re-cased and trimmed before the base raises
             // Validating.
-            if (mProperCase)
+            if (mProperCase && mFilterKeyStokes)
                 this.Text = PersonalKnowledgeManager.ConvertToProperCase(this.Text, true).Trim();
+            else if (mProperCase)
+                base.Text = PersonalKnowledgeManager.ConvertToProperCase(this.Text, true).Trim();
             base.OnValidating(e);
         }
 
@@ -82,9 +84,9 @@ namespace Landevel.UI
             if (!mFilterKeyStokes)
                 return false;
 
-            // Ctrl+C and Ctrl+V both replace the clipboard content with its filtered text. Only
-            // Ctrl+V also replaces Text.
-            if (keyData == (Keys.Control | Keys.C) || keyData == (Keys.Control | Keys.V))
+            // Ctrl+V replaces the clipboard content with its filtered text and replaces Text.
+            // Ctrl+C goes to base processing.
+            if (keyData == (Keys.Control | Keys.V))
             {
                 DataObject data = new DataObject();
                 data.SetData(DataFormats.UnicodeText, ValidText(Clipboard.GetText()));
