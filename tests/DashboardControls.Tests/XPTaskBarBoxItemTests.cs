@@ -60,5 +60,27 @@ namespace DashboardControls.Tests
 
             Assert.False(raised);
         }
+
+        [Fact]
+        public void CompanyDetailsBoxStaysAtTitleHeightOnceCollapsed()
+        {
+            using (Form form = new Form())
+            {
+                XPCompanyDetails box = new XPCompanyDetails();
+                box.Size = new Size(150, 88);
+                form.Controls.Add(box);
+                form.Show();
+
+                box.UpdateDisplayedState(false);
+                System.DateTime end = System.DateTime.Now.AddSeconds(10);
+                while (box.CurrentStatus != Dashboard.Windows.Forms.Action.Collapsed && System.DateTime.Now < end)
+                    Application.DoEvents();
+                box.Refresh();
+                Application.DoEvents();
+
+                Assert.Equal(Dashboard.Windows.Forms.Action.Collapsed, box.CurrentStatus);
+                Assert.Equal(38, box.Height);
+            }
+        }
     }
 }
