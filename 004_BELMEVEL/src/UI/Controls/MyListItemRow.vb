@@ -332,17 +332,19 @@ Public Class MyListItemRow
 
     Public Overrides Sub Draw(ByVal e As System.Windows.Forms.PaintEventArgs, ByVal rect As Rectangle)
 
+        Dim titleFont As New Font("Arial", 10, FontStyle.Bold)
         If HasFocus Then
             e.Graphics.FillRectangle(Brushes.Black, rect)
             ' The text wraps and is clipped to the row rectangle.
-            e.Graphics.DrawString(Title, New Font("Arial", 10, FontStyle.Bold), Brushes.White, rect)
+            e.Graphics.DrawString(Title, titleFont, Brushes.White, rect)
 
         Else
             'Draw background of row
             e.Graphics.FillRectangle(Brushes.Black, rect)
-            e.Graphics.DrawString(Title, New Font("Arial", 10, FontStyle.Bold), Brushes.White, rect)
+            e.Graphics.DrawString(Title, titleFont, Brushes.White, rect)
 
         End If
+        titleFont.Dispose()
 
 
     End Sub
