@@ -95,7 +95,9 @@ Public Class GridPrintAtLocDocument
             Dim newPoint As Point = New Point(x, y)
             ' The grid must be on a form whose MdiParent is set, because that parent's title is
             ' what gets printed.
-            e.Graphics.DrawString(Me._grid.FindForm().MdiParent.Text.Trim(), New Font("Arial", 10, FontStyle.Bold), SystemBrushes.WindowText, newPoint)
+            Using titleFont As New Font("Arial", 10, FontStyle.Bold)
+                e.Graphics.DrawString(Me._grid.FindForm().MdiParent.Text.Trim(), titleFont, SystemBrushes.WindowText, newPoint)
+            End Using
 
         End If
 
