@@ -47,7 +47,7 @@ namespace BELMEVEL.Reports.Collection.CostBreakUpOfLedger
 
                                 byte[] itemarr = stream1.ToArray();
 
-                                s.Append(new System.IO.StreamReader(new System.IO.MemoryStream(itemarr), Encoding.UTF8, true).ReadToEnd());
+                                s.Append(Utility.Data.Text(itemarr));
 
                             }
 
@@ -59,7 +59,7 @@ namespace BELMEVEL.Reports.Collection.CostBreakUpOfLedger
 
             // The result joins several XML documents, each with its own declaration, and an empty
             // collection gives only the first.
-            return new System.IO.StreamReader(new System.IO.MemoryStream(arr), Encoding.UTF8, true).ReadToEnd() + s.ToString();
+            return Utility.Data.Text(arr) + s.ToString();
 
         }
         #endregion

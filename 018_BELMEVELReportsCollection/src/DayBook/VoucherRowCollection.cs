@@ -43,7 +43,7 @@ namespace BELMEVEL.Reports.Collection.DayBook
 
                                 byte[] itemarr = stream1.ToArray();
 
-                                s.Append(new System.IO.StreamReader(new System.IO.MemoryStream(itemarr), Encoding.UTF8, true).ReadToEnd());
+                                s.Append(Utility.Data.Text(itemarr));
 
                             }
 
@@ -54,7 +54,7 @@ namespace BELMEVEL.Reports.Collection.DayBook
             byte[] arr = stream.ToArray();
 
             // Collection first, then the rows in list order.
-            return new System.IO.StreamReader(new System.IO.MemoryStream(arr), Encoding.UTF8, true).ReadToEnd() + s.ToString();
+            return Utility.Data.Text(arr) + s.ToString();
 
         }
     }

@@ -44,7 +44,7 @@ namespace BELMEVEL.Reports.Collection.Depreciation
 
                                 byte[] itemarr = stream1.ToArray();
 
-                                s.Append(new System.IO.StreamReader(new System.IO.MemoryStream(itemarr), Encoding.UTF8, true).ReadToEnd());
+                                s.Append(Utility.Data.Text(itemarr));
 
                             }
 
@@ -56,7 +56,7 @@ namespace BELMEVEL.Reports.Collection.Depreciation
 
             // The documents are joined without a root element, so the text cannot be parsed as a
             // single XML document.
-            return new System.IO.StreamReader(new System.IO.MemoryStream(arr), Encoding.UTF8, true).ReadToEnd() + s.ToString();
+            return Utility.Data.Text(arr) + s.ToString();
 
         }
     }

@@ -59,7 +59,7 @@ namespace BELMEVEL.Reports.Collection.ItemComparison
 
                                     byte[] itemarr = stream1.ToArray();
 
-                                    s.Append(new System.IO.StreamReader(new System.IO.MemoryStream(itemarr), Encoding.UTF8, true).ReadToEnd());
+                                    s.Append(Utility.Data.Text(itemarr));
 
                                 }
 
@@ -70,7 +70,7 @@ namespace BELMEVEL.Reports.Collection.ItemComparison
 
             // Object XML first, then the row documents back to back, each with its own
             // declaration.
-            return new System.IO.StreamReader(new System.IO.MemoryStream(arr), Encoding.UTF8, true).ReadToEnd() + s.ToString();
+            return Utility.Data.Text(arr) + s.ToString();
 
         }
         #endregion

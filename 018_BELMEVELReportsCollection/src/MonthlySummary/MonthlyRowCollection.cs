@@ -45,7 +45,7 @@ namespace BELMEVEL.Reports.Collection.MonthlySummary
 
                                 byte[] itemarr = stream1.ToArray();
 
-                                s.Append(new System.IO.StreamReader(new System.IO.MemoryStream(itemarr), Encoding.UTF8, true).ReadToEnd());
+                                s.Append(Utility.Data.Text(itemarr));
 
                             }
 
@@ -58,7 +58,7 @@ namespace BELMEVEL.Reports.Collection.MonthlySummary
             // The collection document comes first and the row documents follow, each with its own
             // XML declaration, so the result is not a single well-formed document. An empty
             // collection yields only the collection part.
-            return new System.IO.StreamReader(new System.IO.MemoryStream(arr), Encoding.UTF8, true).ReadToEnd() + s.ToString();
+            return Utility.Data.Text(arr) + s.ToString();
 
         }
         #endregion

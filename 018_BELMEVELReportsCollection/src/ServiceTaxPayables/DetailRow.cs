@@ -69,7 +69,7 @@ namespace BELMEVEL.Reports.Collection.ServiceTaxPayables
 
             byte[] arr = stream.ToArray();
 
-            return new System.IO.StreamReader(new System.IO.MemoryStream(arr), Encoding.UTF8, true).ReadToEnd();
+            return Utility.Data.Text(arr);
         }
     }
 }

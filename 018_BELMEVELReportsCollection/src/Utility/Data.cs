@@ -15,5 +15,13 @@ namespace BELMEVEL.Reports.Collection.Utility
         {
             s.Append('\n').Append('\t', level).Append(DebugVisualizer.ToString(item));
         }
+
+        /// <summary>
+        /// The text of an XmlSerializer's UTF-8 output, without its byte-order mark.
+        /// </summary>
+        public static string Text(byte[] xml)
+        {
+            return new System.IO.StreamReader(new System.IO.MemoryStream(xml), Encoding.UTF8, true).ReadToEnd();
+        }
     }
 }

@@ -87,7 +87,7 @@ namespace BELMEVEL.Reports.Collection.ExciseMfg.FormEr5
 
             byte[] arr = stream.ToArray();
 
-            return new System.IO.StreamReader(new System.IO.MemoryStream(arr), Encoding.UTF8, true).ReadToEnd();
+            return Utility.Data.Text(arr);
 
         }
 

@@ -42,7 +42,7 @@ namespace BELMEVEL.Reports.Collection.ExciseMfg.PersonalLedgerAccount
 
                                 byte[] itemarr = stream1.ToArray();
 
-                                s.Append(new System.IO.StreamReader(new System.IO.MemoryStream(itemarr), Encoding.UTF8, true).ReadToEnd());
+                                s.Append(Utility.Data.Text(itemarr));
 
                             }
 
@@ -54,7 +54,7 @@ namespace BELMEVEL.Reports.Collection.ExciseMfg.PersonalLedgerAccount
 
             // Several documents are joined together, so a consumer must split them before parsing;
             // an empty list gives only the collection part.
-            return new System.IO.StreamReader(new System.IO.MemoryStream(arr), Encoding.UTF8, true).ReadToEnd() + s.ToString();
+            return Utility.Data.Text(arr) + s.ToString();
 
         }
         #endregion

@@ -273,7 +273,7 @@ namespace BELMEVEL.Reports.Collection.ExciseMfg.RG23CPARTII
 
                                     byte[] itemarr = stream1.ToArray();
 
-                                    s.Append(new System.IO.StreamReader(new System.IO.MemoryStream(itemarr), Encoding.UTF8, true).ReadToEnd());
+                                    s.Append(Utility.Data.Text(itemarr));
 
                                 }
 
@@ -284,7 +284,7 @@ namespace BELMEVEL.Reports.Collection.ExciseMfg.RG23CPARTII
 
             // Header XML comes first and the rows follow, each with its own XML declaration, so
             // the text holds several documents.
-            return new System.IO.StreamReader(new System.IO.MemoryStream(arr), Encoding.UTF8, true).ReadToEnd() + s.ToString();
+            return Utility.Data.Text(arr) + s.ToString();
 
         }
         #endregion

@@ -37,14 +37,14 @@ namespace BELMEVEL.Reports.Collection.ExciseTrading.ExciseTradingRG23D
 
                                 rowSerializer.Serialize(rowStream, item);
 
-                                s.Append(new System.IO.StreamReader(new System.IO.MemoryStream(rowStream.ToArray()), Encoding.UTF8, true).ReadToEnd());
+                                s.Append(Utility.Data.Text(rowStream.ToArray()));
                             }
                         );
 
             byte[] arr = stream.ToArray();
 
             // The collection part comes before the row parts.
-            return new System.IO.StreamReader(new System.IO.MemoryStream(arr), Encoding.UTF8, true).ReadToEnd() + s.ToString();
+            return Utility.Data.Text(arr) + s.ToString();
         }
         #endregion
     }
