@@ -24,7 +24,7 @@ End Class
 Public Class POSLineDisplay : Inherits NiniHelper
     Public Sub New()
         MyBase.new()
-        AddDefault("OpenMessage", "0001," & Companyinfo.CompanyName.Substring(0, "0001,".Length - 1))
+        AddDefault("OpenMessage", "0001," & Companyinfo.CompanyName)
         AddDefault("TotalMessage", "0002")
         AddDefault("CloseMessage", "0003")
     End Sub
