@@ -70,8 +70,10 @@ Imports Syncfusion.Windows.Forms.Grid
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
 
         ' An angle of 90 runs the gradient from BackColor at the top to StartColor at the bottom.
-        e.Graphics.FillRectangle(New LinearGradientBrush(New RectangleF(0, 0, Me.Width, Me.Height), _
-                        Me.BackColor, StartColor, 90), e.ClipRectangle)
+        Using br As New LinearGradientBrush(New RectangleF(0, 0, Me.Width, Me.Height), _
+                        Me.BackColor, StartColor, 90)
+            e.Graphics.FillRectangle(br, e.ClipRectangle)
+        End Using
 
         If mGrd Is Nothing Then Exit Sub
 
