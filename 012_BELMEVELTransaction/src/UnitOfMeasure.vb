@@ -33,16 +33,16 @@ Public Class UnitOfMeasure
         If IsValid(sUserDate, pattern) Then
             Unit = "No"
             Dim match As Match = Regex.Match(sUserDate, pattern)
-            Value = CDec(match.Groups("value").Value)
+            Value = Decimal.Parse(match.Groups("value").Value, CultureInfo.InvariantCulture)
             Return True
         End If
 
-        pattern = "^" & _value & _separator & _unit & "$"
+        pattern = "^" & _value & _separator & "(?!.*of)" & _unit & "$"
 
         If IsValid(sUserDate, pattern) Then
             Dim match As Match = Regex.Match(sUserDate, pattern)
             Unit = CultureInfo.CurrentCulture.TextInfo.ToTitleCase(match.Groups("unit").Value)
-            Value = CDec(match.Groups("value").Value)
+            Value = Decimal.Parse(match.Groups("value").Value, CultureInfo.InvariantCulture)
             Return True
         End If
 
@@ -52,7 +52,7 @@ Public Class UnitOfMeasure
         If IsValid(sUserDate, pattern) Then
             Dim match As Match = Regex.Match(sUserDate, pattern)
             Unit = CultureInfo.CurrentCulture.TextInfo.ToTitleCase(match.Groups("unit").Value)
-            Value = CDec(match.Groups("value").Value)
+            Value = Decimal.Parse(match.Groups("value").Value, CultureInfo.InvariantCulture)
             Unit2 = CultureInfo.CurrentCulture.TextInfo.ToTitleCase(match.Groups("unit2").Value)
             Return True
         End If
