@@ -802,6 +802,6 @@ Public Structure ShortcutKey
     ''' collections, still use the base field comparison.
     ''' </summary>
     Public Function Equals(ByVal obj As Object) As Boolean
-        Return False
+        Return TypeOf obj Is ShortcutKey AndAlso DirectCast(obj, ShortcutKey).d = d AndAlso String.Equals(DirectCast(obj, ShortcutKey).Description, Description)
     End Function
 End Structure
