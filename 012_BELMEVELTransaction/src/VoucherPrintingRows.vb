@@ -320,6 +320,7 @@ Public Class XmlTemplate
         doc = New XmlDocument
         Dim path As String
         path = UtilityLibForms.UtilityLib.GetAppSettings("VOUCHERPRINT_TEMPLATES")
+        doc.Load(path & xml)
 
         invoice = CType(aTi(VTI), TemplateInfo)("voucher").Value
     End Sub
@@ -327,7 +328,7 @@ Public Class XmlTemplate
         grd = grid
         doc = New XmlDocument
 
-        doc.Load("c:\input.xml")
+        doc.Load(filename)
 
         invoice = CType(aTi(VTI), TemplateInfo)("voucher").Value
 
