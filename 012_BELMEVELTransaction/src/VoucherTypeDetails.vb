@@ -89,6 +89,7 @@ Public Class VoucherTypeDetails
                 RoundingLimit = CType(reader("RoundingLimit"), Double)
                 TemplateFileName = CType(reader("TemplateFileName"), String)
                 UseForExciseManufacturing = CType(reader("UseForExciseManufacturing"), Boolean)
+                If Not IsDBNull(reader("NoOfCopiesForPrint")) Then NoOfCopiesForPrint = CType(reader("NoOfCopiesForPrint"), Integer)
                 UseForProcessJournal = CType(reader("UseForProcessJournal"), Boolean)
                 UserAbbr = CType(reader("UserAbbr"), String)
                 StockGroupID = CType(reader("StockGroupID"), Integer)
