@@ -61,13 +61,15 @@ Public Class VouchersXML
         Dim v As DRADEREL.Voucher
         Dim x As New System.Text.StringBuilder
 
-        For Each voucherID As Integer In vouchersList
-            v = New DRADEREL.Voucher
-            GetVoucher(voucherID, v)
-            x.Append(v.GetXML)
-        Next
-
-        s.Dispose()
+        Try
+            For Each voucherID As Integer In vouchersList
+                v = New DRADEREL.Voucher
+                GetVoucher(voucherID, v)
+                x.Append(v.GetXML)
+            Next
+        Finally
+            s.Dispose()
+        End Try
         Return GetFullXML(x.ToString)
 
     End Function
@@ -168,11 +170,19 @@ Public Class VouchersXML
 
     Public Function GetXMLforDNote(ByVal vouchersID As Integer) As DRADEREL.InvoiceDelNotes
         Dim s As New Common.SQL
-        Return s.GetDelNote("*", "vouchers.VouchersID = " & vouchersID)
+        Try
+            Return s.GetDelNote("*", "vouchers.VouchersID = " & vouchersID)
+        Finally
+            s.Dispose()
+        End Try
     End Function
     Public Function GetXMLforOrder(ByVal vouchersID As Integer) As DRADEREL.InvoiceOrderLists
         Dim s As New Common.SQL
-        Return s.GetOrderList("*", "vouchers.vouchersID = " & vouchersID)
+        Try
+            Return s.GetOrderList("*", "vouchers.vouchersID = " & vouchersID)
+        Finally
+            s.Dispose()
+        End Try
     End Function
     ''' <summary>
     ''' Delivery notes and orders are attached after the reader is disposed and may be Nothing when
@@ -276,9 +286,13 @@ Public Class VouchersXML
     'Get a Voucher as DRADEREL Object
     Public Sub GetVoucher(ByVal voucherID As Integer, ByVal v As DRADEREL.Voucher, Optional ByVal TaxClassificationID As Integer = 0, Optional ByVal ClaimableID As Integer = 0)
         Dim s As New Common.SQL
+        v.ID = voucherID
         Dim voucher As Reader = s.GetVoucher("*", v)
-        ' No reader means v is returned untouched.
-        If voucher Is Nothing Then Exit Sub
+        ' No reader means v is returned with only its ID set.
+        If voucher Is Nothing Then
+            s.Dispose()
+            Exit Sub
+        End If
         Try
 
             SetVoucherObject(voucher, v)
