@@ -157,9 +157,9 @@ Partial Friend Class frmAccountingDetails
                         Me.DeleteCostAllocationRows(rowIndex + 1)
                         Me.SetData()
                         If mParameters._Caller.isUpdating = True Then
-                            ' CDbl throws on blank or non-numeric text, and control then passes to
-                            ' the Catch.
-                            If CDbl(.GetCellValue(rowIndex, 1)) <> 0 Then
+                            ' Val gives 0 for blank or non-numeric text, so the allocation update
+                            ' is skipped and the total is still calculated.
+                            If Val(.GetCellValue(rowIndex, 1)) <> 0 Then
                                 Dim CA As DRADEREL.AccountingAllocation = Me.GetAccountingObject(rowIndex)
                                 CA.Amount = .ActiveCellFloat
                                 Me.ShowCurrentBalance(rowIndex, CA.AccountId, CA.Amount)
