@@ -217,6 +217,7 @@ Public Class frmCommissionJournal
 
                 cboCurrency.SelectedValue = frmCur.CurrencyID
             End If
+            frmCur.Dispose()
         End If
     End Sub
 #End Region
