@@ -144,8 +144,7 @@ Partial Class frmDescription
                 totRows = Int(Desc.Length / 40)
                 For row = 0 To totRows
                     .dRow = 0 + row
-                    .Item(0, colStart) = Microsoft.VisualBasic.Mid(Desc, colStart, 40)
-                    .Item(0, colEnd) = Microsoft.VisualBasic.Mid(Desc, colEnd, 40)
+                    .Item(row, 0) = Microsoft.VisualBasic.Mid(Desc, colStart + 1, 40)
                     colEnd += 40
                     colStart += 40
                 Next
