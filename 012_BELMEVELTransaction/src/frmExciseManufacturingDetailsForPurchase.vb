@@ -73,6 +73,7 @@ Public Class frmExciseManufacturingDetailsForPurchase
     Private Sub frmExciseDetailsForPurchase_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F2 Then
             Dim EAObj As DRADEREL.ExciseAllocation = GetExciseAllocationObject()
+            If EAObj Is Nothing Then Exit Sub
             EAObj.AcceptChanges()
             Call Main.PopExciseAllocation(EAObj, Me.grd.ActiveRowIndex, Me.grd.ActiveColIndex)
         End If
@@ -167,7 +168,7 @@ Public Class frmExciseManufacturingDetailsForPurchase
 
     Public Sub SetData() Implements IExciseDetails.SetData
         'The data is taken from the data grid which is used to update the mvParam Property.
-        If mParamExciseDetails Is Nothing Then
+        If mParamExciseDetails IsNot Nothing Then
             Me.mParamExciseDetails.LstLR = Nothing
             Me.mParamExciseDetails.SST = Nothing
             Me.mParamExciseDetails.CST = Nothing
