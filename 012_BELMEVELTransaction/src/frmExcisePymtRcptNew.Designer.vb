@@ -157,7 +157,7 @@ Partial Class frmExcisePymtRcptNew
         '
         'TableLayoutPanel1
         '
-        Me.TableLayoutPanel1.ColumnCount = 1
+        Me.TableLayoutPanel1.ColumnCount = 3
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 20.0!))
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 20.0!))
@@ -171,13 +171,13 @@ Partial Class frmExcisePymtRcptNew
         Me.TableLayoutPanel1.Controls.Add(Me.dtpDutyTakeDate, 0, 7)
         Me.TableLayoutPanel1.Controls.Add(Me.lblArrears, 2, 0)
         Me.TableLayoutPanel1.Controls.Add(Me.cmbArrears, 2, 1)
-        Me.TableLayoutPanel1.Controls.Add(Me.dtpCheque, 1, 3)
+        Me.TableLayoutPanel1.Controls.Add(Me.dtpCheque, 1, 5)
         Me.TableLayoutPanel1.Controls.Add(Me.lblChallanNo, 1, 0)
         Me.TableLayoutPanel1.Controls.Add(Me.txtChallanNo, 1, 1)
         Me.TableLayoutPanel1.Controls.Add(Me.lblChallanDate, 1, 2)
         Me.TableLayoutPanel1.Controls.Add(Me.dtpChallan, 1, 3)
         Me.TableLayoutPanel1.Controls.Add(Me.txtChequeNo, 2, 3)
-        Me.TableLayoutPanel1.Controls.Add(Me.lblChequeNo, 0, 2)
+        Me.TableLayoutPanel1.Controls.Add(Me.lblChequeNo, 2, 2)
         Me.TableLayoutPanel1.Controls.Add(Me.lblChequeDate, 1, 4)
         Me.TableLayoutPanel1.Location = New System.Drawing.Point(1, 113)
         Me.TableLayoutPanel1.Name = "TableLayoutPanel1"

@@ -41,4 +41,16 @@ Public Class ExcisePaymentWindowTests
                                       Assert.Equal(New String() {"Basic Excise Duty|1000.00", "Education Cess|20.00", "|0.00"}, OtherVoucherWindowsTests.Rows(drilled, "grd", 1, 1, 3))
                                   End Sub)
     End Sub
+
+    <Fact>
+    Public Sub TheChequeAndChallanBoxesSitEachUnderItsOwnLabel()
+        VoucherJobsTests.WithMain(Sub(main)
+                                      main.Show()
+                                      Dim f As Form = OtherVoucherWindowsTests.OpenFromGallery(main, "Excise Payment")
+                                      Dim cell = Function(name As String) CType(f.Controls.Find(name, True).Single().Parent, TableLayoutPanel).GetPositionFromControl(f.Controls.Find(name, True).Single())
+                                      For Each pair As String() In {New String() {"lblChequeNo", "txtChequeNo"}, New String() {"lblChequeDate", "dtpCheque"}, New String() {"lblChallanDate", "dtpChallan"}}
+                                          Assert.Equal(New TableLayoutPanelCellPosition(cell(pair(0)).Column, cell(pair(0)).Row + 1), cell(pair(1)))
+                                      Next
+                                  End Sub)
+    End Sub
 End Class
