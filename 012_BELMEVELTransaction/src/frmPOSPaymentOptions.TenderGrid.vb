@@ -193,19 +193,19 @@ Partial Public Class frmPOSPaymentOptions
         ' Column 2: Amount Due
         col = New GridColumnDescriptor("AMOUNTDUE")
         col.HeaderText = "Amount Due"
-        col.HeaderStyle.Description = "DisplayText     Item Group."
+        col.HeaderStyle.Description = "DisplayText     Amount due."
         col.MaxLength = 80
         col.ReadOnly = True
         col.Width = 160
-        col.ToolTipText = "Column 2: Item Group"
+        col.ToolTipText = "Column 2: Amount Due"
         cols.Add(col)
 
         ' Column 3: Amount Received
         col = New GridColumnDescriptor("AMOUNTRECIEVED")
         col.HeaderText = "Amount Received"
-        col.HeaderStyle.Description = "DisplayText     Start Year Month Date."
+        col.HeaderStyle.Description = "DisplayText     Amount received."
         col.MaxLength = 20
-        col.ToolTipText = "Column 3: Start Date "
+        col.ToolTipText = "Column 3: Amount Received"
         cols.Add(col)
 
         Me.grd.SetColWidths()
