@@ -13,6 +13,13 @@ Partial Class frmPOS_New
     Public WithEvents dtp_VoucherDate As BELMEVEL.UI.Controls.TallyDate
 
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
     End Sub 'Dispose
 
     <System.Diagnostics.DebuggerStepThrough()> _
