@@ -148,8 +148,13 @@ Partial Public Class frmPOS_New
         ' ExecuteNonQuery needs an open connection, so GetSQLConnection must hand back one that is
         ' already open. The affected-row count is discarded, so an ID that matches no row passes
         ' without any signal.
-        cmd.ExecuteNonQuery()
-        cnn.Close()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            cmd.Dispose()
+            cnn.Close()
+            cnn.Dispose()
+        End Try
 
         ' The base delete runs only after the row delete has returned without an exception;
         ' reordering these would run the base step even when the row delete fails.
