@@ -26,6 +26,9 @@ Partial Class frmPhysicalStock
 #Region " Windows Form Designer generated code "
 
     Protected Overrides Sub Dispose(ByVal Disposing As Boolean)
+        If Disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
         MyBase.Dispose(Disposing)
     End Sub
 
