@@ -48,6 +48,7 @@ Public Class frmPhysicalStock
 
     Sub New(ByVal laVoucherTypeAbbr As String, ByVal laVoucherTypeID As Integer, ByVal voucherDate As Date)
         MyClass.New(laVoucherTypeAbbr, laVoucherTypeID)
+        DTP_VoucherDate.VoucherDate = voucherDate
     End Sub
 
 #Region "Grid Control Fields"
@@ -160,7 +161,7 @@ Public Class frmPhysicalStock
         'for the same batch.Should return boolean True in that case.
         'If this function returns true the batch tags in the xml
         'are replaced by the actaul data .
-        If BA.BatchID = -1 Or BA.GodownID = -1 Or ItemID = -1 Then Return False
+        If BA.BatchID = -1 Or BA.GodownID = -1 Or ItemID = -1 Then tdbl.Dispose() : Return False
         Dim sFilter As String = tdbl.COL_BATCHID & " = " & BA.BatchID
         tdv = tdbl.GetVoucherRelatedData(BA.BatchID, ItemID)
 
@@ -182,6 +183,7 @@ Public Class frmPhysicalStock
                 End If
             End If
         Else
+            tdbl.Dispose()
             Return False
         End If
         tdbl.Dispose()
@@ -258,8 +260,8 @@ Public Class frmPhysicalStock
         End If
         'Delete the detail grid rows and remove the IA object from the product if the same is found on the same row.
         For i = 1 To count
-            GetInventoryAllocationObject(rowIndex + 1).IsDeleted = True
-            GetInventoryAllocationObject(rowIndex + 1).BatchAllocationList(0).IsDeleted = True
+            GetInventoryAllocationObject(rowIndex + i).IsDeleted = True
+            GetInventoryAllocationObject(rowIndex + i).BatchAllocationList(0).IsDeleted = True
         Next
         Return True
     End Function
@@ -357,7 +359,7 @@ Public Class frmPhysicalStock
         End If
 
         IA.Amount = grd.Rows(rowIndex + 1).Cells(eCol.Amount).Value
-        If CheckBatchInDatabase(BA, (GetProductRowIndex_SI(rowIndex) + 1)) Then
+        If CheckBatchInDatabase(BA, IA.StockItemID) Then
 
         End If
     End Sub
@@ -449,7 +451,7 @@ Public Class frmPhysicalStock
                 counter += 1
             Next
         Catch
-
+            Throw
         Finally
             grd.BatchProcessComplete()
             grd.EndUpdate()
