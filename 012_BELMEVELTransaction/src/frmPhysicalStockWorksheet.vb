@@ -63,7 +63,9 @@ Public Class frmPhysicalStockWorksheet
                 currentRowIndex = 0
                 ba.BatchID = ds.Tables("ExpiryDate").Rows(currentRowIndex)("BatchID")
                 ba.ManufacturingDate = ds.Tables("ExpiryDate").Rows(currentRowIndex)("MfgDate")
-                ba.ExpirationDate = ds.Tables("ExpiryDate").Rows(currentRowIndex)("ExpiryDate")
+                If Not ds.Tables("ExpiryDate").Rows(currentRowIndex).IsNull("ExpiryDate") Then
+                    ba.ExpirationDate = ds.Tables("ExpiryDate").Rows(currentRowIndex)("ExpiryDate")
+                End If
             End If
         Catch ex As Exception
             Throw ex
