@@ -103,12 +103,15 @@ Public Class frmPrintPreview
 
     ''' <summary>
     ''' This runs before the focused control sees the key, so Delete closes the form from
-    ''' anywhere. The function returns False, so the key is not marked as handled.
+    ''' anywhere. For Delete the function returns False, so the key is not marked as handled;
+    ''' other keys go on to the base processing.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.Delete Then
             Me.Close()
+            Return False
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub butApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butApply.Click
@@ -120,7 +123,7 @@ Public Class frmPrintPreview
     End Sub
 
     Private Sub ApplyTemplates()
-        SaveTemplateFile("d:\Inetpub\wwwroot\Invoice_09-29-2006_.VST")
+        SaveTemplateFile(CStr(ListBox1.SelectedItem))
     End Sub
 
     Private Sub SaveTemplateFile(ByVal FileName As String)
@@ -170,6 +173,7 @@ Public Class frmPrintPreview
     Private Sub bbiSetup_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiSetup.ItemClick
 
         Dim ps As PageSetupDialog = New PageSetupDialog
+        ps.Document = PrintPreviewControl1.Document
         ps.ShowDialog()
         ' Set whether the dialog was accepted or cancelled.
         bCallFromSetup = True
