@@ -122,7 +122,7 @@ Public Class frmRecallObject
         Me.GridLoad()
     End Sub
 
-    Private Sub grd_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub grd_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grd.DoubleClick
         Me.doRecallObject()
         Me.Close()
     End Sub
