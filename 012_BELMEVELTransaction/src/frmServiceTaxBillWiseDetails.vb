@@ -214,6 +214,7 @@ Partial Friend Class frmServiceTaxBillwiseDetails
         Dim dtPendingForProductID As DataTable
         ' VouchersID defaults to 0 when the caller gives no voucher.
         dtPendingForProductID = PendingBillBalanceTotalByProductId(LedgerID, dRow, VouchersID)
+        Return dtPendingForProductID
     End Function
 
     Private Sub GetTotal(ByVal rowIndex As Integer)
@@ -238,7 +239,7 @@ Partial Friend Class frmServiceTaxBillwiseDetails
         m_Value = ""
         ' Returns Nothing, not an empty string, so callers that Trim or UCase the result must
         ' accept Nothing.
-        If Me.grd.Item(Me.grd.CurrentCellRowIndex, 1).ToString Is DBNull.Value Then Return Nothing
+        If Me.grd.Item(Me.grd.CurrentCellRowIndex, 1).CellValue Is Nothing OrElse IsDBNull(Me.grd.Item(Me.grd.CurrentCellRowIndex, 1).CellValue) Then Return Nothing
         m_Value = Me.grd.CurrentRowItem.List.Text
         Return m_Value
     End Function
