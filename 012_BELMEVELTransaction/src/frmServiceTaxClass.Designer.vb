@@ -6,6 +6,7 @@
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        MyBase.Dispose(disposing)
     End Sub
     Friend WithEvents lblName As System.Windows.Forms.Label
     Friend WithEvents cboExciseTaxClass As UI.LookUpComboEdit
