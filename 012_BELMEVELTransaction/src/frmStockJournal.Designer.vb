@@ -6,6 +6,7 @@ Partial Public Class frmStockJournal
 
     ' Form overrides dispose to clean up the component list.
     Protected Overrides Sub Dispose(ByVal Disposing As Boolean)
+        If Disposing AndAlso components IsNot Nothing Then components.Dispose()
         MyBase.Dispose(Disposing)
         RemoveHandler BELMEVEL.HotKeys.ChangeHotKeys, AddressOf Me.FeaturesChanged
     End Sub
