@@ -162,9 +162,9 @@ Partial Public Class frmSubstituteItemList
         Dim strsql As String = Nothing
         If Me.txtItemName.Text <> "" Then
             ' Single quotes are doubled so typed text stays inside the LIKE literal. For example,
-            ' ab'c becomes '%ab''c%'. Search rows carry only ItemID and Itemname, with no Amount
-            ' column at index 4.
-            strsql = "SELECT ItemID, Itemname from tblitems where itemname like '%" & Replace(Me.txtItemName.Text, "'", "''") & "%' AND AllocatedID=-3"
+            ' ab'c becomes '%ab''c%'. Search rows carry the same columns, in the same order, as
+            ' the full list.
+            strsql = "SELECT ItemID,ItemCode,Itemname,StockGroupID,0 as Amount,'N' as IsSelected from tblitems where itemname like '%" & Replace(Me.txtItemName.Text, "'", "''") & "%' AND AllocatedID=-3"
             Me.mconBELMEVELConnection.FillDataTable(strsql, Me.mdtSubstituteItems)
             Me.grd.DataSource = Me.mdtSubstituteItems
         Else
