@@ -331,7 +331,11 @@ End Class
 		' A row whose period id text equals GIVENUMBER yields no entity.
 		If row.Item(CProviderAlias(DCV_BUDGET_PERIOD_ID)).ToString <> GIVENUMBER Then
 			Dim id As Integer = CType(row.Item(CProviderAlias(DCV_BUDGET_PERIOD_ID)), Integer)
-			Me.GetByPrimaryKey(id)
+			Dim _period As Common.IBaseEntity = Me.GetByPrimaryKey(id)
+			If _period Is Nothing Then
+				_period = New BudgetPeriod(Me, row)
+			End If
+			Return _period
 		Else
             Return Nothing
         End If
