@@ -31,7 +31,7 @@ Imports UtilityLibrary.Utility
     ''' For rows loaded into the view; the other constructor is for new entities.
     ''' </summary>
     Sub New(ByVal _view As BuyingExchangeRateView, ByVal row As DataRow)
-        MyBase.New(_view)
+        MyBase.New(_view, row)
     End Sub
 
     ' use this for creating new entities
