@@ -129,9 +129,8 @@ Public Class ConversionCurrencyParser
             ' throws DivideByZeroException.
             sTempForeignAmount = CStr(Me.BaseConvAmount / Me.ForExConvAmount)
             dConvRate = Me.mConvertionRate
-            ' Prints the rate, the base name twice, the ratio, the foreign name and the rate
-            ' again. With rate 75, base INR and foreign USD this gives "75 INR INR = 75 USD @ 75".
-            retstr = Me.mConvertionRate & " " & sTempBaseSign & " " & Me.mBaseCurrencyName & " = " & sTempForeignAmount & " " & sTempForeignSign & " @ " & Me.mConvertionRate
+            ' Prints the base amount and name, the ratio, the foreign name and the rate.
+            retstr = sTempBaseAmount & " " & sTempBaseSign & " = " & sTempForeignAmount & " " & sTempForeignSign & " @ " & Me.mConvertionRate
         ElseIf sBaseAmount.Length = 0 Then
             sTempBaseSign = CStr(Me.mBaseCurrencyName)
             sTempBaseAmount = CStr(Me.ForExConvAmount)
@@ -254,6 +253,10 @@ Public Class ConversionCurrencyParser
         If (sTempBaseAmount <> "0" And sTempForeignAmount <> "0") Then
             decideSigns(sTempBaseAmount, sTempBaseSign, sTempForeignAmount, sTempForeignSign)
         End If
+
+        sBaseAmount = sTempBaseAmount
+        sForeignAmount = sTempForeignAmount
+        sForeignSign = sTempForeignSign
 
     End Function
 #End Region
