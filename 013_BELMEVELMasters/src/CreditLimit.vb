@@ -498,7 +498,7 @@ End Class
     ''' </summary>
     Public Overrides ReadOnly Property OwnerEntityFieldName() As String
         Get
-            Return "CreditLimit"
+            Return "CreditLimitID"
         End Get
     End Property
 
