@@ -11,7 +11,7 @@ Public Class EnumerablePermuter
 
     ''' <summary>
     ''' The first list changes fastest. numLooped counts resets over the whole run, and the walk
-    ''' stops once it passes m.Length. Two lists of two give four visits.
+    ''' stops once the last list is exhausted. Two lists of two give four visits.
     ''' </summary>
     Public Sub VisitAll(ByVal ParamArray m() As IEnumerable)
         Dim numLooped As Integer
@@ -38,7 +38,7 @@ udirok:
             If a(i).MoveNext() = True Then
                 GoTo udirok
             Else
-                If numLooped > m.Length Then
+                If i = m.Length - 1 Then
                     Exit Sub
                 Else
                     ' Needs Reset support: arrays and List(Of T) allow it, while iterator
