@@ -55,7 +55,10 @@ Public Class FrmAutoUnitOfMeasurement
 #Region "Supplementary Functions : Code for CheckBoxes with NodeCheck and Childcheck"
 
     Private Sub SetCheckedNode(ByVal node As DevExpress.XtraTreeList.Nodes.TreeListNode)
-        SetCheckedParentNodes(node, Not node.Checked)
+        Dim check As CheckState = CheckState.Checked
+        If node.CheckState = CheckState.Checked Then check = CheckState.Unchecked
+        SetCheckedChildNodes(node, check)
+        SetCheckedParentNodes(node, check)
     End Sub
 
     ''' <summary>
@@ -75,10 +78,17 @@ Public Class FrmAutoUnitOfMeasurement
         If node Is Nothing Then Return
         Dim state As CheckState
         Dim prevState As CheckState
-        node.Checked = check
-        prevState = state
-        state = GetCheckState(node)
-        SetCheckedParentNodes(node.ParentNode, check)
+        node.CheckState = check
+        If node.ParentNode Is Nothing Then Return
+        prevState = check
+        For Each n As DevExpress.XtraTreeList.Nodes.TreeListNode In node.ParentNode.Nodes
+            state = n.CheckState
+            If state <> prevState Then
+                prevState = CheckState.Indeterminate
+                Exit For
+            End If
+        Next
+        SetCheckedParentNodes(node.ParentNode, prevState)
     End Sub
 
 #End Region
@@ -111,7 +121,7 @@ Public Class FrmAutoUnitOfMeasurement
 
     Private Sub tlAccounts_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tlAccounts.KeyDown
         ' Key code 32 is Space with no modifiers.
-        If e.KeyData = 32 Then
+        If e.KeyData = 32 AndAlso tlAccounts.FocusedNode IsNot Nothing Then
             SetCheckedNode(tlAccounts.FocusedNode)
         End If
     End Sub

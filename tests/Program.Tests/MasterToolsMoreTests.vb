@@ -147,6 +147,24 @@ Public Class MasterToolsMoreTests
                  End Sub)
     End Sub
 
+    ''' <summary>Space on an auto-create screen's tree while no node is focused ticks nothing and raises no error.</summary>
+    <Fact>
+    Public Sub AutoCreateScreensTakeSpaceWithNoNodeFocused()
+        WithMain(Sub(main)
+                     For Each screen As Form In New Form() {New BELMEVEL.Masters.FrmAutoLedger, New BELMEVEL.Masters.FrmAutoUnitOfMeasurement}
+                         Using screen
+                             screen.MdiParent = main
+                             screen.Show()
+                             Application.DoEvents()
+                             Dim tree As DevExpress.XtraTreeList.TreeList = CType(Field(screen, "tlAccounts"), DevExpress.XtraTreeList.TreeList)
+                             tree.FocusedNode = Nothing
+                             GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tree, New Object() {New KeyEventArgs(Keys.Space)})
+                             Assert.DoesNotContain(tree.Nodes.Cast(Of TreeNode)(), Function(n) n.Checked)
+                         End Using
+                     Next
+                 End Sub)
+    End Sub
+
     ''' <summary>
     ''' An auto-create screen stays open only when the company's security (Tools > Security) lets ledgers (units of
     ''' measure) be created: at level 1 (display and print) the user is told and the screen closes.
