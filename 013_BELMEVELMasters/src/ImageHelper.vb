@@ -28,7 +28,9 @@ Public Class ImageHelper
 
         Dim stm As New System.IO.MemoryStream(byteArray)
         Dim bResult As Bitmap
-        bResult = New Bitmap(stm)
+        Using bTemp As New Bitmap(stm)
+            bResult = New Bitmap(bTemp)
+        End Using
         stm.Close()
 
         Return bResult
@@ -52,7 +54,7 @@ Public Class ImageHelper
                               ByVal lookupID As Integer, ByVal ImageFieldName As String, _
                               ByVal image As Bitmap) As Boolean
         Dim strQuery As String
-        Dim objBIRImagethumbnail As Bitmap
+        Dim objBIRImagethumbnail As Bitmap = Nothing
 
         Try
             objBIRImagethumbnail = CreateThumbnail(image)
@@ -64,6 +66,8 @@ Public Class ImageHelper
             Return True
         Catch ex As Exception
             Return False
+        Finally
+            If objBIRImagethumbnail IsNot Nothing Then objBIRImagethumbnail.Dispose()
         End Try
     End Function
 
