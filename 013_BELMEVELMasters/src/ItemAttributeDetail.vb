@@ -106,7 +106,7 @@ Imports BELMEVEL.Interfaces
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function InternalIsValid() As Boolean
-
+        Return True
     End Function
 
 
