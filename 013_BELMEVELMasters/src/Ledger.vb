@@ -10,10 +10,9 @@ Partial Public Class Ledger
 
     Public ReadOnly Property View() As ILedgerView Implements ILedger.View
         Get
-            ' MyBase calls BaseMasterEntity's GetView directly and skips the override further
-            ' down, so a LedgerView is not created lazily through this property. The result must
-            ' also convert to ILedgerView.
-            Return MyBase.GetView
+            ' Me.GetView runs the override further down, so a LedgerView is created lazily
+            ' through this property. The result must also convert to ILedgerView.
+            Return CType(Me.GetView(), ILedgerView)
         End Get
     End Property
 
