@@ -16,7 +16,7 @@ Public Class LedgerBillWiseAllocation
 #Region "Constructors"
 
     Public Sub New(ByVal _view As LedgerBillWiseAllocationView, ByVal row As DataRow)
-        MyBase.New(_view)
+        MyBase.New(_view, row)
     End Sub
 
     Public Sub New(ByVal _view As LedgerBillWiseAllocationView)
