@@ -16,7 +16,7 @@ Public Class LedgerExciseOpeningBalanceDetail
 #Region "Constructors"
 
     Public Sub New(ByVal _view As LedgerExciseOpeningBalanceDetailView, ByVal row As DataRow)
-        MyBase.New(_view)
+        MyBase.New(_view, row)
     End Sub
     Public Sub New(ByVal _view As LedgerExciseOpeningBalanceDetailView)
         MyBase.New(_view)
