@@ -6,7 +6,7 @@ Public Class LogFile
     Private i As Integer
     Private sLog As Microsoft.VisualBasic.Logging.FileLogTraceListener
     Public Sub New()
-
+        sLog = New Microsoft.VisualBasic.Logging.FileLogTraceListener()
     End Sub
     'add new function to LogFile class
     Public Sub Add(ByVal name As String)
@@ -18,6 +18,7 @@ Public Class LogFile
         sr = File.OpenText(sLog.FullLogFileName)
         ' Counts characters in the whole log file, not lines or entries.
         i = sr.ReadToEnd.Length
+        sr.Close()
         Return i
     End Function
 End Class
