@@ -3,7 +3,13 @@ Partial Class MasterBaseNew
 
     'Form overrides dispose to clean up the component list.
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-
+        Try
+            If disposing Then
+                If components IsNot Nothing Then components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
     End Sub
 
     Private components As System.ComponentModel.IContainer
