@@ -30,16 +30,17 @@ Public Class OLEObjectHelper
     ''' <returns>a FileDetails object containg the file details</returns>
     ''' <remarks></remarks>
     Public Shared Function OpenFile(Optional ByVal Filter As String = "All Files|*.*", Optional ByVal DefaultExtension As String = "") As FileDetails
-        Dim dlg As New OpenFileDialog
+        Using dlg As New OpenFileDialog
 
-        dlg.Filter = Filter
-        dlg.DefaultExt = DefaultExtension
+            dlg.Filter = Filter
+            dlg.DefaultExt = DefaultExtension
 
-        OpenFile = Nothing
+            OpenFile = Nothing
 
-        If dlg.ShowDialog() = DialogResult.OK Then
-            OpenFile = GetFileDetails(dlg.FileName)
-        End If
+            If dlg.ShowDialog() = DialogResult.OK Then
+                OpenFile = GetFileDetails(dlg.FileName)
+            End If
+        End Using
 
         Return OpenFile
     End Function
