@@ -141,6 +141,9 @@ Friend Class TotalsPanel1
         b1 = New LinearGradientBrush(Me.ClientRectangle, c1, c2, 315, True)
         b2 = New LinearGradientBrush(Me.ClientRectangle, c2, c3, 320, True)
         b3 = New LinearGradientBrush(Me.ClientRectangle, c3, c1, 325, True)
+        b1.Dispose()
+        b2.Dispose()
+        b3.Dispose()
 
     End Sub
     Protected Overrides Sub OnPaintBackground(ByVal pevent As System.Windows.Forms.PaintEventArgs)
