@@ -127,8 +127,8 @@ Public Class StockItemExciseManufacturingDetail
     'Value : view's xml
     '******************************************************************************
     Public Overrides Function GetXML() As String
-        ' Built by string joining with no escaping. RateOfDuty follows the current culture, so
-        ' a rate such as 12.36 may appear as "12,36". MethodOfCalculation is written as its
+        ' Built by string joining with no escaping. RateOfDuty uses the invariant culture, so
+        ' a rate such as 12.36 appears as "12.36". MethodOfCalculation is written as its
         ' underlying enum number.
         Dim XML As String = ""
         XML = XML & "<XRoot>"
@@ -136,7 +136,7 @@ Public Class StockItemExciseManufacturingDetail
         XML = XML & "<ID>" & Me.PrimaryKey & "</ID>"
         ' With no duty type, an empty ALTER_ID attribute is written and the element is kept.
         XML = XML & "<TYPEOFDUTY ALTER_ID='" & If(Me.TypeOfDuty Is Nothing, "", CStr(Me.TypeOfDuty.PrimaryKey)) & "'></TYPEOFDUTY>"
-        XML = XML & "<RATEOFDUTY>" & Me.RateOfDuty & "</RATEOFDUTY>"
+        XML = XML & "<RATEOFDUTY>" & Me.RateOfDuty.ToString(System.Globalization.CultureInfo.InvariantCulture) & "</RATEOFDUTY>"
         XML = XML & "<METHODOFCALCULATION>" & Me.MethodOfCalculation & "</METHODOFCALCULATION>"
         XML = XML & "</EXCISETYPE>"
         XML = XML & "</XRoot>"
