@@ -75,8 +75,8 @@ Public Class StockItemSubstitute
 #End Region
 #Region "Methods"
     Private Function InternalContains(ByVal StockItemID As Integer) As Boolean
+        Dim iDR As IDataReader = Nothing
         Try
-            Dim iDR As IDataReader
             Dim sSql As String
             ' StockItemID is an Integer, so only digits are joined into the SQL. The query returns
             ' the substitutes recorded for that item.
@@ -102,6 +102,10 @@ Public Class StockItemSubstitute
             ' Database or conversion errors come out as the entity's Exception, and the original
             ' is dropped.
             Throw Me.Exception
+        Finally
+            If Not iDR Is Nothing Then
+                iDR.Close()
+            End If
         End Try
     End Function
     '******************************************************************************************
