@@ -40,8 +40,12 @@ Public Class UnitOfMeasureParser
             End If
 
             If bResult = True Then
-                Unit = sTempUnit
-                Value = sTempValue
+                Dim dTempValue As Decimal
+                bResult = Decimal.TryParse(sTempValue, dTempValue)
+                If bResult = True Then
+                    Unit = sTempUnit
+                    Value = dTempValue
+                End If
             End If
             If bResult = True Then
                 With validateMatch.Groups
@@ -54,8 +58,12 @@ Public Class UnitOfMeasureParser
                 End If
 
                 If bResult = True Then
-                    Unit2 = sTempUnit
-                    Value2 = sTempValue
+                    Dim dTempValue2 As Decimal
+                    bResult = Decimal.TryParse(sTempValue, dTempValue2)
+                    If bResult = True Then
+                        Unit2 = sTempUnit
+                        Value2 = dTempValue2
+                    End If
                 End If
 
             End If
