@@ -112,7 +112,7 @@ Partial Public Class VoucherClassGroup : Inherits BaseChildEntity : Implements I
         ' A duplicate group is checked before the required-group rule. Either failure leaves the
         ' function returning False.
         If ExistInGroupList() Then
-            RaiseEvent InvalidEntry(ErrorMessages.GroupValue, ErrorMessages.MsgInvalidEntry, ClassGroup.ToString())
+            RaiseEvent InvalidEntry(ErrorMessages.GroupValue, ErrorMessages.MsgInvalidEntry, Convert.ToString(ClassGroup))
             Exit Function
         End If
         ' A missing group is reported only when the owner of the owning VoucherClass fails its own
@@ -140,9 +140,9 @@ RaiseMessage:
         ' returns the default False.
         For Each row As DataRow In View.DataView.Table.Rows
 
-            If StringEx.SafeString(row.Item(View.ClassGroupID)) _
-                = mData(colBaseMetaData, View.ClassGroupID) _
-                AndAlso row.RowState <> DataRowState.Deleted Then
+            If row.RowState <> DataRowState.Deleted _
+                AndAlso StringEx.SafeString(row.Item(View.ClassGroupID)) _
+                = mData(colBaseMetaData, View.ClassGroupID) Then
 
                 Return True
             End If
@@ -426,11 +426,11 @@ Partial Public Class VoucherClassLedger : Inherits BaseChildEntity : Implements 
         ' a conflicting default ledger, a duplicate additional ledger, a missing ledger, then the
         ' VAT tax class.
         If ExistInDefaultLedgerList() Then
-            RaiseEvent InvalidEntry(ErrorMessages.LedgerName, ErrorMessages.MsgInvalidEntry, ClassLedger.ToString())
+            RaiseEvent InvalidEntry(ErrorMessages.LedgerName, ErrorMessages.MsgInvalidEntry, Convert.ToString(ClassLedger))
             Exit Function
         End If
         If ExistInAdditionalLedgerList() Then
-            RaiseEvent InvalidEntry(ErrorMessages.LedgerName, ErrorMessages.MsgInvalidEntry, ClassLedger.ToString())
+            RaiseEvent InvalidEntry(ErrorMessages.LedgerName, ErrorMessages.MsgInvalidEntry, Convert.ToString(ClassLedger))
             Exit Function
         End If
         ' A missing ledger is reported only when the owner of the owning VoucherClass fails its
@@ -477,10 +477,10 @@ RaiseMessage:
         ' default row exists, only that same ledger passes this check, whatever this entity's own
         ' IsDefault flag is.
         For Each row As DataRow In View.DataView.Table.Rows
-            If CBool(row.Item(View.IsDefault)) = True _
+            If row.RowState <> DataRowState.Deleted _
+                AndAlso CBool(row.Item(View.IsDefault)) = True _
                 AndAlso StringEx.SafeString(row.Item(View.LedgerID)) _
-                <> mData(colBaseMetaData, View.LedgerID) _
-                AndAlso row.RowState <> DataRowState.Deleted Then
+                <> mData(colBaseMetaData, View.LedgerID) Then
 
                 Return True
             End If
@@ -496,10 +496,10 @@ RaiseMessage:
         ' A conflict is a non-default row that holds the same ledger id. Ids are compared as
         ' strings, with the cell read through StringEx.SafeString.
         For Each row As DataRow In View.DataView.Table.Rows
-            If CBool(row.Item(View.IsDefault)) = False _
+            If row.RowState <> DataRowState.Deleted _
+                AndAlso CBool(row.Item(View.IsDefault)) = False _
                 AndAlso StringEx.SafeString(row.Item(View.LedgerID)) _
-                = mData(colBaseMetaData, View.LedgerID) _
-                AndAlso row.RowState <> DataRowState.Deleted Then
+                = mData(colBaseMetaData, View.LedgerID) Then
 
                 Return True
             End If
@@ -792,6 +792,7 @@ Partial Public Class VoucherClassView : Inherits BaseChildView : Implements IVou
         Try
             Dim cSQL As String = SQLFactory.DeleteVoucherClass(CInt(m_Data))
             If cSQL = "" Then
+                DBCommit()
                 Exit Sub
             End If
             Dim drEach As DataRow
@@ -812,9 +813,10 @@ Partial Public Class VoucherClassView : Inherits BaseChildView : Implements IVou
     ''' </summary>
     Private Sub DeleteVoucherClass(ByVal mRecID As Integer)
         Err.Description = SQLFactory.DeleteVtypeView(mRecID)
-        If Err.Description Is Nothing Then
+        If Err.Description = "" Then
             Exit Sub
         End If
+        Throw New Exception(Err.Description)
     End Sub
 End Class
 #End Region
