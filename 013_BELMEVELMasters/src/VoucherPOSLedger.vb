@@ -3,7 +3,7 @@ Imports CipCrypt
 Partial Public Class VoucherPOSLedger : Inherits BaseChildEntity : Implements IVoucherPOSLedger
 #Region "Constructors"
     Public Sub New(ByVal _view As VoucherPOSLedgerView, ByVal row As DataRow)
-        MyBase.New(_view)
+        MyBase.New(_view, row)
     End Sub
     Public Sub New(ByVal _view As VoucherPOSLedgerView)
         MyBase.New(_view)
