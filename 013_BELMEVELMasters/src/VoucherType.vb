@@ -494,6 +494,7 @@ Imports Extension
             obj.VoucherTypeName = newName
             obj.Save()
         Catch exp As Exception
+            Throw
         End Try
     End Sub
     Public Overloads Overrides Sub Delete()
