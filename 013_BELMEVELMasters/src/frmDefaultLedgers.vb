@@ -244,14 +244,6 @@ Partial Friend Class frmDefaultLedgers
 
             .SetRowHeight(iStartRow + dRow - 1, 13)
 
-            ' These calls use dRow itself, not the offset row. A call with dRow 3 therefore also
-            ' formats grid row 3, and there the symbol column is set as a boolean cell.
-            .SetCellDataType(dRow, ECOL.PERCENTAGE, GridExtensions.DataEntryGrid.CellDataTypeEnum.dgvDecimal)
-            .SetCellDataType(dRow, ECOL.PercentageSymbol, GridExtensions.DataEntryGrid.CellDataTypeEnum.dgvBoolean)
-            .SetCellIntegralHeight(dRow, ECOL.PercentageSymbol)
-            .SetCellIntegralHeight(dRow, ECOL.LEDGERNAME)
-            .SetCellIntegralHeight(dRow, ECOL.PERCENTAGE)
-
             .Redraw = True
         End With
     End Sub
