@@ -2,6 +2,10 @@ Partial Class frmDiscountScheme
     Inherits BELMEVEL.MasterBaseNew
 
     Protected Overrides Sub Dispose(ByVal Disposing As Boolean)
+        If Disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(Disposing)
     End Sub
     'Required for Windows Form Designer
     Private components As System.ComponentModel.IContainer
