@@ -110,14 +110,21 @@ Public Class frmImportFromExcel
     'it initiate the whole importing process
     Private Sub Import()
         'selection of entity with no path is not allowed
-        If txtPath.Text = "" AndAlso Me.ActiveControl IsNot Nothing AndAlso TypeOf (Me.ActiveControl) Is Landevel.UI.XpButton2 Then
+        If txtPath.Text = "" Then
             MessageBox.Show("Select a file to import.", "Utility", MessageBoxButtons.OK, MessageBoxIcon.Information)
             txtPath.Focus()
             Exit Sub
         End If
 
         'holds the filename as activecell value with extension of xls
-        Dim FileName As String = If(sheet Is Nothing, "", Convert.ToString(sheet.Range(1, 1).Value)) & ".xls"
+        Dim FileName As String = ""
+        Try
+            Dim wbSelected As IWorkbook = New ExcelEngine().Excel.Workbooks.Open(txtPath.Text)
+            FileName = Convert.ToString(wbSelected.Worksheets(0).Range(1, 1).Value)
+        Catch ex As Exception
+            'a file that cannot be opened is reported when the import opens it
+        End Try
+        FileName &= ".xls"
         'populate stock group entity value from the textbox
         If cmbEntity.Text = "Stock Group Master" Then
             FileName = "StockGroup.xls"
