@@ -853,7 +853,7 @@ End Structure
     End Function
 
     Private Function FillAmount(ByVal rowIndex As Integer, ByVal actualQuantity As Decimal, ByVal rate As Decimal, ByVal unit As Integer) As Decimal
-        Return FillAmount(rowIndex, actualQuantity, rate, CInt(SetConversionFactor(rowIndex, CInt(unit))))
+        Return actualQuantity * rate * SetConversionFactor(rowIndex, unit)
     End Function
 
     ''' <summary>
