@@ -29,13 +29,13 @@ Public Class frmLCMaterialReceivingDetails
     ''' </summary>
     Private Sub SetData()
         LC.GoodReceivedQty = txtGoodsReceivedQty.Text
-        If LC.DateOfGoodsReceived IsNot Nothing Then
+        If dtGoodsReceivedDate.IsDirty Then
             LC.DateOfGoodsReceived = dtGoodsReceivedDate.DateValue()
         End If
-        If LC.DateDocSendToPort IsNot Nothing Then
+        If dtDocSendToPort.IsDirty Then
             LC.DateDocSendToPort = dtDocSendToPort.DateValue()
         End If
-        If LC.CurrencyFixingDate IsNot Nothing Then
+        If dtCurrencyFixingDate.IsDirty Then
             LC.CurrencyFixingDate = dtCurrencyFixingDate.DateValue()
         End If
         LC.CurrencyRate = txtCurrencyRate.Text
@@ -44,15 +44,15 @@ Public Class frmLCMaterialReceivingDetails
         LC.CommInvoiceQty = txtCommInvoiceQty.Text
         LC.CommInvoiceValue = txtCommInvoiceValue.Text
         LC.CustomInvoiceValue = txtCustomInvoiceValue.Text
-        If LC.BillOfEntryDate IsNot Nothing Then
+        If dtBillOfEntryDate.IsDirty Then
             LC.BillOfEntryDate = dtBillOfEntryDate.DateValue()
         End If
         LC.BillOfEntryNo = txtBillOfEntryNo.Text
-        If LC.ClearingDate IsNot Nothing Then
+        If dtClearingDate.IsDirty Then
             LC.ClearingDate = dtClearingDate.DateValue()
         End If
         LC.InvCoverNoteNo = txtInvCoverNoteNo.Text
-        If LC.BLAWBCNDate IsNot Nothing Then
+        If dtBLAWBCNDate.IsDirty Then
             LC.BLAWBCNDate = dtBLAWBCNDate.DateValue()
         End If
         LC.BLAWBCNNo = txtBLAWBCNNo.Text
@@ -62,7 +62,7 @@ Public Class frmLCMaterialReceivingDetails
         LC.VoyageNo = txtVoyageNo.Text
         LC.CustomInvoiceValue = txtInsuranceAmount.Text
         LC.CommercialInvNo = txtCommercialInvNo.Text
-        If LC.CommercialInvDate IsNot Nothing Then
+        If dtCommercialInvDate.IsDirty Then
             LC.CommercialInvDate = dtCommercialInvDate.DateValue()
         End If
     End Sub
