@@ -318,8 +318,7 @@ Public Class frmMRPList
 
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyCode As System.Windows.Forms.Keys) As Boolean
-        ' Returning True marks every command key as handled, so none reaches the base form's key
-        ' processing.
-        Return True
+        ' Command keys are passed on to the base form's key processing.
+        Return MyBase.ProcessCmdKey(msg, keyCode)
     End Function
 End Class
