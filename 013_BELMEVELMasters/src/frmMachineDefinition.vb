@@ -242,9 +242,9 @@ Public Class frmMachineDefinition
         If IsNothing(dt) Then Return "Current"
 
         ' Only the 01/01/1940 default date is stored as "Current"; any other date is stored as its
-        ' short-date text. The match is on formatted text, so it works only where the culture's
-        ' short date format renders that date as exactly "01/01/1940".
-        If dt.ToShortDateString = "01/01/1940" Then
+        ' short-date text. The match is on the date value, so it does not depend on the culture's
+        ' short date format.
+        If dt.Date = New DateTime(1940, 1, 1) Then
             Return "Current"
         Else
             Return dt.ToShortDateString
