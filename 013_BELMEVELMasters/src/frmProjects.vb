@@ -45,8 +45,8 @@ Partial Public Class frmProjects
         ' The current entry is saved first. If that save returns False because the data is
         ' invalid, the current entry stays loaded and no new project is created. A blank entry that
         ' is not stored (a new screen, a deleted project) has nothing to save.
-        If (prj.PrimaryKey = 0 AndAlso txtName.Text.Trim() = "") OrElse InternalSave() = True Then
-            Dim oldWID As String = prj.PrimeWindowID
+        If prj Is Nothing OrElse (prj.PrimaryKey = 0 AndAlso txtName.Text.Trim() = "") OrElse InternalSave() = True Then
+            Dim oldWID As String = If(prj Is Nothing, Nothing, prj.PrimeWindowID)
             prj = DAL.primeData.CreateProject
 
             ' The new project is saved by the next save, once its fields are filled in.
