@@ -213,6 +213,8 @@ Partial Public Class frmRateOfExchange : Inherits MasterBaseNew : Implements IDa
 
     ' Both validation events go through ValidateGrid, but only the ValidateCell path can cancel
     ' the edit. The lost-focus path just shows the message.
+    RemoveHandler Me.grd.ValidateCell, AddressOf Me.grd_ValidateCell
+    RemoveHandler Me.grd.ValidateCellOnLostFocus, AddressOf Me.grd_ValidateCellOnLostFocus
     AddHandler Me.grd.ValidateCell, AddressOf Me.grd_ValidateCell
     AddHandler Me.grd.ValidateCellOnLostFocus, AddressOf Me.grd_ValidateCellOnLostFocus
   End Sub
