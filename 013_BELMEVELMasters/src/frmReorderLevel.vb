@@ -197,7 +197,7 @@ Partial Public Class frmReorderLevel
         ' keep only their lookup entries.
         grd.ChangeCellTypeToComboBox(frmReorderLevel.ECOL.Period, "Period", "Per_PeriodName", "Per_PeriodID")
         grd.ChangeCellTypeToComboBox(frmReorderLevel.ECOL.PeriodType, "ProportionType", "Proportion_Type_Name", "Proportion_Type_Id")
-        grd.ChangeCellTypeToComboBox(frmReorderLevel.ECOL.Priority, "Priority_Type", "RangeID", "Priority")
+        grd.ChangeCellTypeToComboBox(frmReorderLevel.ECOL.Priority, "Priority_Type", "Priority", "RangeID")
 
 
     End Sub
