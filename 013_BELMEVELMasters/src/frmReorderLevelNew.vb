@@ -188,7 +188,7 @@ Partial Public Class frmReorderLevelNew
         ' keep only their lookup entries.
         grd.ChangeCellTypeToComboBox(ECOL.Period, "Period", "Per_PeriodName", "Per_PeriodID")
         grd.ChangeCellTypeToComboBox(ECOL.PeriodType, "ProportionType", "Proportion_Type_Name", "Proportion_Type_Id")
-        grd.ChangeCellTypeToComboBox(ECOL.Priority, "Priority_Type", "RangeID", "Priority")
+        grd.ChangeCellTypeToComboBox(ECOL.Priority, "Priority_Type", "Priority", "RangeID")
 
 
     End Sub
@@ -521,6 +521,7 @@ Partial Public Class frmReorderLevelNew
     Private Sub FillData(ByVal dtReorder As DataTable)
         Try
             grd.Table = "tblReorderLevel"
+            dtID.Rows.Clear()
             Dim drs() As DataRow
             Dim dRowR As Integer
             Dim dRowM As Integer
