@@ -29,7 +29,7 @@ Public Class frmShowLedgerAttachments
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        OwnerEntity = CType(StockItem.GetStockItem(ID), ILedger)
+        OwnerEntity = New LedgerView().Find(ID)
     End Sub
 
     Sub New(ByVal name As String)
@@ -38,7 +38,7 @@ Public Class frmShowLedgerAttachments
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        OwnerEntity = CType(StockItem.GetStockItem(name), ILedger)
+        OwnerEntity = New LedgerView().Cast(Of Ledger)().FirstOrDefault(Function(l) l.Name = name)
 
     End Sub
 
