@@ -229,7 +229,6 @@ Partial Public Class frmStkItem
 
             Me.cmbUnder.PrefixUpDown = New XpUpDown()
             .Controls.Add(Me.cmbUnder.PrefixUpDown, 2, 4)
-            Me.txtSupplierItemName.PrefixUpDown = New XpUpDown()
             Me.chkBoM.PrefixUpDown = New XpUpDown()
             Me.chkSetStdRate.PrefixUpDown = New XpUpDown()
 
