@@ -512,6 +512,7 @@ Public Class frmVoucherType
         Dim bRet As Boolean
 
         bRet = clsMasters.SaveVoucherType(entityVoucherType, iVoucherId, dsMaster)
+        If bRet = False Then Exit Function
 
         If bRet = True Then
             If nMode = EnumFormMode.CreateNewMode OrElse iVoucherId <= 0 Then    'voucherId (a screen opened from the gallery starts with none)
@@ -669,7 +670,7 @@ Public Class frmVoucherType
         Else
             ' Only the first match is compared. The name may stay only when that match is the row
             ' being edited.
-            If ((drsSearch(0)("Id")) = dr(0)) Then
+            If ((drsSearch(0)("Id")) = dr(EClassCOL.ID)) Then
                 dr(dCol) = sValue
             Else
                 NotifyInGrid(".", getMessage(msgVoucherExists), New Point(4, 0), grdClass)
