@@ -48,7 +48,7 @@ Partial Public Class frmWorkCenter
 
     Private Sub FillcmbUnderView(Optional ByVal ID As Int32 = -1)
         ' Passes the current record name. ID stays -1 when the caller has no entry to select.
-        MyBase.FillcmbUnderView(FeatureEntryType.E_WorkCenter, workcenter.WorkCenterName, ID)
+        MyBase.FillcmbUnderView(FeatureEntryType.E_WorkCenter, If(workcenter IsNot Nothing, workcenter.WorkCenterName, String.Empty), ID)
     End Sub
 
     Private Sub GridLoad()
@@ -110,7 +110,7 @@ Partial Public Class frmWorkCenter
             For i = 0 To dt.Rows.Count - 1
                 strCode = dt.Rows(i).Item("mdl_code")
                 m = GetNewMachine()
-                If Not strCode Is Nothing Then
+                If Not strCode Is Nothing AndAlso Not IsDBNull(strCode) Then
                     m.Code = strCode
                     dt.Rows(i).Item("Machine ID") = m.ID
                 Else
