@@ -11,8 +11,8 @@ Imports BELMEVEL.Common
 Public Module VoucherEntryXML
 
     ''' <summary>
-    ''' The Voucher is returned even when GetVoucher exits early, in which case its fields keep
-    ''' their defaults.
+    ''' The Voucher is returned even when GetVoucher exits early, in which case its fields other
+    ''' than the ID keep their defaults.
     ''' </summary>
     Public Function GetVoucherObject(ByVal vouchersID As Integer) As Voucher
         Dim v As New Voucher
@@ -193,7 +193,11 @@ Public Module VoucherEntryXML
     ''' <remarks></remarks>
     Public Function GetXMLforDNote(ByVal vouchersID As Integer) As InvoiceDelNotes
         Dim s As New Common.SQL
-        Return s.GetDelNote("*", "vouchers.VouchersID = " & vouchersID)
+        Try
+            Return s.GetDelNote("*", "vouchers.VouchersID = " & vouchersID)
+        Finally
+            s.Dispose()
+        End Try
     End Function
 
     ''' <summary>
@@ -204,7 +208,11 @@ Public Module VoucherEntryXML
     ''' <remarks></remarks>
     Public Function GetXMLforOrder(ByVal vouchersID As Integer) As InvoiceOrderLists
         Dim s As New Common.SQL
-        Return s.GetOrderList("*", "vouchers.vouchersID = " & vouchersID)
+        Try
+            Return s.GetOrderList("*", "vouchers.vouchersID = " & vouchersID)
+        Finally
+            s.Dispose()
+        End Try
     End Function
 
     ''' <summary>
@@ -345,9 +353,13 @@ Public Module VoucherEntryXML
 
     Public Sub GetVoucher(ByVal voucherID As Integer, ByVal v As Voucher)
         Dim s As New Common.SQL
+        v.ID = voucherID
         Dim voucherReader As Reader = s.GetVoucher("*", v)
-        ' No reader means v comes back untouched.
-        If voucherReader Is Nothing Then Exit Sub
+        ' No reader means v comes back with only its ID set.
+        If voucherReader Is Nothing Then
+            s.Dispose()
+            Exit Sub
+        End If
         Try
 
             SetVoucherObject(voucherReader, v)
