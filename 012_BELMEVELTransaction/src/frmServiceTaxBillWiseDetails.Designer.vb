@@ -7,6 +7,7 @@ Partial Class frmServiceTaxBillwiseDetails
 
     'Form overrides dispose to clean up the component list.
     Protected Overrides Sub Dispose(ByVal Disposing As Boolean)
+        MyBase.Dispose(Disposing)
     End Sub
 
     Public WithEvents grd As GridExtensions.DataEntryGrid
