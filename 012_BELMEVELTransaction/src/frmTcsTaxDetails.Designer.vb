@@ -12,6 +12,7 @@ Partial Class frmTcsTaxDetails : Inherits BELMEVEL.Transaction.BaseDialog
 
     'Form overrides dispose to clean up the component list.
     Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
+        MyBase.Dispose(Disposing)
     End Sub
 
     Public WithEvents grd As GridExtensions.DataEntryGrid
