@@ -31,6 +31,7 @@ Partial Class frmProcessJournal
 #Region " Dispose"
 
     Protected Overrides Sub Dispose(ByVal Disposing As Boolean)
+        MyBase.Dispose(Disposing)
     End Sub
 
 #End Region
