@@ -2,7 +2,13 @@ Partial Public Class frmTCSChallan
     Inherits BaseReports
 
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
-
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
     End Sub
 
     'Required by the Windows Form Designer
