@@ -3,6 +3,13 @@ Partial Class frmPriceLevels
 
 	'Form overrides dispose to clean up the component list.
 	Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+		Try
+			If disposing AndAlso components IsNot Nothing Then
+				components.Dispose()
+			End If
+		Finally
+			MyBase.Dispose(disposing)
+		End Try
 	End Sub
 	Friend WithEvents grd As GridExtensions.DataEntryGrid
 	'Required by the Windows Form Designer
