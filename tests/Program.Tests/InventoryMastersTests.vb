@@ -38,6 +38,21 @@ Public Class InventoryMastersTests
 
 
     <Fact>
+    Public Sub MRPListClosesOnEscape()
+        Dim main As MDIMain = MDIMain.DefInstance
+        Try
+            main.Show()
+            Dim list As Form = Open(main, WID.Masters.Inventory.MRPList, New List(Of String))
+            Press(list, Keys.Escape)
+            Application.DoEvents()
+            Assert.True(list.IsDisposed, "Escape reaches the base screen, which closes the list")
+        Finally
+            main.Hide()
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub MRPListShowsEveryItemWithItsMRP()
         db.Execute("HomeCo", "INSERT INTO tblStockItem (Name) VALUES ('Soap Bar')")
         Dim itemID As Integer = CInt(db.Query("HomeCo", "SELECT ID FROM tblStockItem WHERE Name = 'Soap Bar'").Rows(0)(0))
