@@ -70,8 +70,11 @@ Public Class FrmAutoLedger
 #Region "Supplementary Functions : Code for CheckBoxes with NodeCheck and Childcheck"
 
     Private Sub SetCheckedNode(ByVal node As TreeListNode)
-        ' Toggles the node and pushes the same value up through every ancestor.
-        SetCheckedParentNodes(node, Not node.Checked)
+        ' Toggles the node and its descendants; each ancestor takes its children's common state.
+        Dim check As CheckState = CheckState.Checked
+        If node.CheckState = CheckState.Checked Then check = CheckState.Unchecked
+        SetCheckedChildNodes(node, check)
+        SetCheckedParentNodes(node, check)
     End Sub
 
     ''' <summary>
@@ -91,10 +94,17 @@ Public Class FrmAutoLedger
         If node Is Nothing Then Return
         Dim state As CheckState
         Dim prevState As CheckState
-        node.Checked = check
-        prevState = state
-        state = GetCheckState(node)
-        SetCheckedParentNodes(node.ParentNode, check)
+        node.CheckState = check
+        If node.ParentNode Is Nothing Then Return
+        prevState = check
+        For Each n As TreeListNode In node.ParentNode.Nodes
+            state = n.CheckState
+            If state <> prevState Then
+                prevState = CheckState.Indeterminate
+                Exit For
+            End If
+        Next
+        SetCheckedParentNodes(node.ParentNode, prevState)
     End Sub
 
 
