@@ -27,7 +27,7 @@ Imports UtilityLibrary.Utility
 #Region "Constructors   -   generated   -   handled"
 
     Sub New(ByVal _view As CreditLimitView, ByVal row As DataRow)
-        MyBase.New(_view)
+        MyBase.New(_view, row)
 
 #Region "constructor code - user added"
 
@@ -279,7 +279,7 @@ End Class
 #Region "Constructors   -   generated   -   handled"
 
     Sub New(ByVal _view As CreditLimitDetailView, ByVal row As DataRow)
-        MyBase.New(_view)
+        MyBase.New(_view, row)
 
 #Region "constructor code - user added"
 
