@@ -31,7 +31,7 @@ Imports UtilityLibrary.Utility
     ''' That caller then adds the new entity to the view.
     ''' </summary>
     Sub New(ByVal _view As CostCategoryView, ByVal row As DataRow)
-        MyBase.New(_view)
+        MyBase.New(_view, row)
 
 #Region "constructor code - user added"
 
