@@ -4,6 +4,13 @@
     Private components As System.ComponentModel.IContainer
 
     Protected Overrides Sub Dispose(ByVal Disposing As Boolean)
+        Try
+            If Disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(Disposing)
+        End Try
     End Sub
 
     Public WithEvents grd As GridExtensions.DataEntryGrid
