@@ -4,6 +4,13 @@ Partial Class frmAttachments
     Inherits BaseDialog2
 
     Protected Overrides Sub Dispose(ByVal Disposing As Boolean)
+        Try
+            If Disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(Disposing)
+        End Try
     End Sub
 
     'Required by the Windows Form Designer
