@@ -2,6 +2,13 @@ Partial Class frmSerialNo
     Inherits BaseDialog2
 
     Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
+        Try
+            If Disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(Disposing)
+        End Try
     End Sub
 
     'Required by the Windows Form Designer
