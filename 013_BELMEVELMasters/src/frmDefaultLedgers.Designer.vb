@@ -3,6 +3,13 @@ Partial Friend Class frmDefaultLedgers
     Private components As System.ComponentModel.IContainer
 
     Protected Overrides Sub Dispose(ByVal Disposing As Boolean)
+        Try
+            If Disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(Disposing)
+        End Try
     End Sub
 
 	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
