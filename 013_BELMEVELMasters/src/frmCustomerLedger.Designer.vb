@@ -8,6 +8,13 @@ Partial Class frmCustomerLedger
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
+        Try
+            If Disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(Disposing)
+        End Try
     End Sub
     'Required by the Windows Form Designer
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
