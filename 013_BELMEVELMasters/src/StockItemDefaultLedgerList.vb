@@ -315,18 +315,18 @@ Public Class StockItemDefaultLedgerList
     '******************************************************************************
     Public Overrides Function GetXML() As String
         ' Values are joined as plain strings, with no XML escaping. Booleans come out as "True" or
-        ' "False" and enums as their underlying number. Percentage and RoundingLimit follow the
-        ' current culture, so 12.5 may be written as "12,5".
+        ' "False" and enums as their underlying number. Percentage and RoundingLimit use the
+        ' invariant culture, so 12.5 is written as "12.5".
         Dim XML As String = ""
         XML = XML & "<XRoot>"
         XML = XML & "<DEFLEDGERLIST>"
         XML = XML & "<ID>" & Me.PrimaryKey & "</ID>"
         XML = XML & "<SALES>" & Me.Sales & "</SALES>"
         XML = XML & "<LEDGER_FROM_ITEM>" & Me.LedgerFromItem & "</LEDGER_FROM_ITEM>"
-        XML = XML & "<PERCENTAGE>" & Me.Percentage & "</PERCENTAGE>"
+        XML = XML & "<PERCENTAGE>" & Me.Percentage.ToString(System.Globalization.CultureInfo.InvariantCulture) & "</PERCENTAGE>"
         XML = XML & "<REMOVE_ZERO_ENTRIES>" & Me.RemoveZeroEntries & "</REMOVE_ZERO_ENTRIES>"
         XML = XML & "<ROUNDING_METHOD>" & Me.RoundingMethods & "</ROUNDING_METHOD>"
-        XML = XML & "<ROUNDING_LIMIT>" & Me.RoundingLimit & "</ROUNDING_LIMIT>"
+        XML = XML & "<ROUNDING_LIMIT>" & Me.RoundingLimit.ToString(System.Globalization.CultureInfo.InvariantCulture) & "</ROUNDING_LIMIT>"
         XML = XML & "<TAX_CLASSIFICATION>" & Me.TaxClassification & "</TAX_CLASSIFICATION>"
         ' With no ledger, the LEDGER element is still written, with an empty ALTER_ID attribute. A
         ' reader must treat '' as "no ledger".
