@@ -3,7 +3,7 @@ Imports CipCrypt
 Partial Public Class VoucherPrefix : Inherits BaseChildEntity : Implements IVoucherPrefix
 #Region "Constructors"
     Public Sub New(ByVal _view As VoucherPrefixView, ByVal row As DataRow)
-        MyBase.New(_view)
+        MyBase.New(_view, row)
     End Sub
     ''' <summary>
     '''  Create new voucher prefix
