@@ -22,7 +22,7 @@ Public Class StockItemExciseManufacturingDetail
 
 #Region "Construtors"
     Public Sub New(ByVal _view As StockItemExciseManufacturingDetailView, ByVal row As DataRow)
-        MyBase.New(_view)
+        MyBase.New(_view, row)
     End Sub
     Public Sub New(ByVal _view As StockItemExciseManufacturingDetailView)
         MyBase.New(_view)
