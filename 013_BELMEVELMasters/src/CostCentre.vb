@@ -31,7 +31,7 @@ Imports UtilityLibrary.Utility
     ''' caller adds the entity to the view afterwards.
     ''' </summary>
     Sub New(ByVal _view As CostCentreView, ByVal row As DataRow)
-        MyBase.New(_view)
+        MyBase.New(_view, row)
 
 #Region "constructor code - user added"
 
