@@ -14,7 +14,7 @@ Public Class PriceList
 
     Public Sub New(ByVal _view As PriceListView, ByVal row As DataRow)
 
-        MyBase.New(_view)
+        MyBase.New(_view, row)
 
     End Sub
 
