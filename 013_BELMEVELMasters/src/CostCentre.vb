@@ -281,6 +281,9 @@ Imports UtilityLibrary.Utility
 
         End If
 
+        ' Save the record itself
+        MyBase.Save()
+
         ' Save any children we may have
         [Alias].Update(CostCentreID)
 
