@@ -54,19 +54,6 @@ Public Class FrmAutoLedger
 
     End Sub
 
-#Region "Find Check State"
-    ''' <summary>
-    ''' Reads the first column of the bound row as the check state, for example 1 gives Checked.
-    ''' Anything that is not a DataRowView, including Nothing, counts as Unchecked.
-    ''' </summary>
-    Private Function GetCheckState(ByVal obj As Object) As CheckState
-        Dim row As DataRowView = TryCast(obj, DataRowView)
-        If obj Is Nothing OrElse row Is Nothing Then Return CheckState.Unchecked
-        Return CType(CInt(row(0)), CheckState)
-    End Function
-
-#End Region
-
 #Region "Supplementary Functions : Code for CheckBoxes with NodeCheck and Childcheck"
 
     Private Sub SetCheckedNode(ByVal node As TreeListNode)

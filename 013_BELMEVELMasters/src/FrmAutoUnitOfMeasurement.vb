@@ -41,17 +41,6 @@ Public Class FrmAutoUnitOfMeasurement
         tlAccounts.RefreshDataSource()
     End Sub
 
-#Region "Find Check State"
-    ''' <summary>
-    ''' Column 0 of a DataRowView is read as the state. A non-row or Nothing gives Unchecked.
-    ''' </summary>
-    Private Function GetCheckState(ByVal obj As Object) As CheckState
-        Dim row As DataRowView = TryCast(obj, DataRowView)
-        If obj Is Nothing OrElse row Is Nothing Then Return CheckState.Unchecked
-        Return CType(CInt(row(0)), CheckState)
-    End Function
-
-#End Region
 #Region "Supplementary Functions : Code for CheckBoxes with NodeCheck and Childcheck"
 
     Private Sub SetCheckedNode(ByVal node As DevExpress.XtraTreeList.Nodes.TreeListNode)
