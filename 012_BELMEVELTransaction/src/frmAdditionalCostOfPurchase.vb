@@ -135,7 +135,7 @@ Public Class frmAdditionalCostOfPurchase
         Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
-    Private Sub frmQuickPayments_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAdditionalCostOfPurchase_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' In the designer the form is hosted without the running application, so loading data
             ' here would fail.
@@ -615,7 +615,7 @@ Public Class frmAdditionalCostOfPurchase
     Private Function ValidateGrid(ByRef dRow As Integer, ByRef dCol As Integer, ByVal sValue As String, ByVal iID As Integer) As Boolean
     End Function
 
-    Private Sub frmQuickPayments_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
+    Private Sub frmAdditionalCostOfPurchase_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Try
             Dim sEve As String = "frmQuickPayments.Paint"
             Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)
@@ -628,7 +628,7 @@ Public Class frmAdditionalCostOfPurchase
     End Sub
 
 #Region " Resize Events "
-    Private Sub frmQuickPayments_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub frmAdditionalCostOfPurchase_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         Try
             Dim sEve As String = "frmQuickPayments.frmQuickPayments_Resize"
             Log.Log(">> Enter : " + sEve, ELoglevel.LDEBUG)

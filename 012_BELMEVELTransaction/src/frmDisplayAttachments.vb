@@ -15,7 +15,7 @@ Public Class frmDisplayAttachments
 
     End Sub
 
-    Private Sub frmAttachments_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmDisplayAttachments_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         Me.FillAttachments()
         ' Centers the title and places the link just after it. Resize repeats this so both stay
@@ -24,7 +24,7 @@ Public Class frmDisplayAttachments
         Me.lnkAttachments.Left = Me.lblTitle.Right
     End Sub
 
-    Private Sub frmShowAttachments_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub frmDisplayAttachments_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         Me.lblTitle.Left = (Me.Width - Me.lblTitle.Width) \ 2
         Me.lnkAttachments.Left = Me.lblTitle.Right
     End Sub

@@ -32,7 +32,7 @@ Public Class frmExciseDetailsForCreditNote
         e.Cancel = Not Me.AcceptScreen()
     End Sub
 
-    Private Sub frmSupplierDetails_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmExciseDetailsForCreditNote_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
     End Sub
 
@@ -40,7 +40,7 @@ Public Class frmExciseDetailsForCreditNote
     End Sub
 
 
-    Private Sub frmSupplierDetails_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmExciseDetailsForCreditNote_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     End Sub
 
     Private Sub grd_ValidateCell(ByRef rowIndex As Integer, ByRef colIndex As Integer, ByVal value As String, ByVal ID As Integer, ByRef Cancel As Boolean, ByVal bIsMouseClick As Boolean) Handles grd.ValidateCell

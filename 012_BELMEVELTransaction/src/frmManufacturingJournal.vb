@@ -593,7 +593,7 @@ Partial Public Class frmManufacturingJournal
     Private Sub VisibleUnVisibleControls()
     End Sub
 #Region "Form level Events"
-    Private Sub frmStockJournal_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmManufacturingJournal_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
     Private Sub frmManufacturingJournal_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         BeforeLoad(StartDateTime)

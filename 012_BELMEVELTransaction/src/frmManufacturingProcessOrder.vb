@@ -760,7 +760,7 @@ Partial Public Class frmManufacturingProcessOrder
         UpdateVoucherCurrentAction()
     End Sub
 
-    Private Sub frmInvoiceEntry_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmManufacturingProcessOrder_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
 
 
     End Sub

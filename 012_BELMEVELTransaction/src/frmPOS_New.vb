@@ -417,10 +417,10 @@ Partial Public Class frmPOS_New
     End Function
 #End Region
 
-    Private Sub frmPOS_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmPOS_New_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
     End Sub
 
-    Private Sub frmPOS_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmPOS_New_Load(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
 
     Private Sub ButtonTender_Click(ByVal sender As Object, ByVal e As System.EventArgs)

@@ -909,7 +909,7 @@ Public Class frmPhysicalStock
         LoadVoucher(currentVoucherID)
     End Sub
 
-    Private Sub frmStockJournal_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmPhysicalStock_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
 
     End Sub
 

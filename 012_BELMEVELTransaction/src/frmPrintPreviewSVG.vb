@@ -27,7 +27,7 @@ Public Class frmPrintPreviewSVG
 
     End Sub
 
-    Private Sub frmPrintPreview_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPrintPreviewSVG_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The name must match the item Name set in the designer.
         Me.BarManager1.Items.Item("bbiSetup").Visibility = BarItemVisibility.Always

@@ -266,12 +266,12 @@ Partial Public Class frmProcessJournal : Inherits frmVoucherBase : Implements IT
     ''' <summary>
     ''' Setting e.Cancel to True keeps the form open.
     ''' </summary>
-    Private Sub frmSequence_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub frmProcessJournal_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
     End Sub
 
-    Private Sub frmsequence_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmProcessJournal_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
-    Private Sub frmsequence_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmProcessJournal_Load(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
     Private Sub cmbProject2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
     End Sub
