@@ -285,7 +285,7 @@ Partial Public Class BaseSmartList
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub frmSmartList_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub BaseSmartList_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' KeyPreview is set in the designer, so Escape reaches this handler even while the grid
         ' has focus.
         If e.KeyCode = Keys.Escape Then Me.Close()
@@ -294,7 +294,7 @@ Partial Public Class BaseSmartList
 
 #Region "View Selection"
 
-    Private Sub frmSmartList_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BaseSmartList_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 
