@@ -95,7 +95,7 @@ Public Class frmPrintPreview
     ''' The document (when the preview shows one) is disposed when the form closes, so the owner
     ''' must not use it after closing.
     ''' </summary>
-    Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub frmPrintPreview_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         If e.Equals(CancelEventArgs.Empty) = False Then
             PrintPreviewControl1.Document?.Dispose()
         End If

@@ -49,7 +49,7 @@ Public Class frmPrintPreviewSVG
 
     End Sub
 
-    Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub frmPrintPreviewSVG_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
 
     End Sub
 
