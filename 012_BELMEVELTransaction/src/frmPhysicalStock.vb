@@ -155,38 +155,38 @@ Public Class frmPhysicalStock
     Private Function CheckBatchInDatabase(ByVal BA As BatchAllocation, ByVal ItemID As Integer) As Boolean
 
         'Check for the existing stock item in the batch.
-        Dim tdbl As New BATCH_DETAILSTable
-        Dim tdv As DataTable
+        Dim batchDetails As New BATCH_DETAILSTable
+        Dim batchVoucherData As DataTable
         Dim bReturn As Boolean
         'for the same batch.Should return boolean True in that case.
         'If this function returns true the batch tags in the xml
         'are replaced by the actaul data .
-        If BA.BatchID = -1 Or BA.GodownID = -1 Or ItemID = -1 Then tdbl.Dispose() : Return False
-        Dim sFilter As String = tdbl.COL_BATCHID & " = " & BA.BatchID
-        tdv = tdbl.GetVoucherRelatedData(BA.BatchID, ItemID)
+        If BA.BatchID = -1 Or BA.GodownID = -1 Or ItemID = -1 Then batchDetails.Dispose() : Return False
+        Dim sFilter As String = batchDetails.COL_BATCHID & " = " & BA.BatchID
+        batchVoucherData = batchDetails.GetVoucherRelatedData(BA.BatchID, ItemID)
 
-        If Not tdv Is Nothing AndAlso tdv.Rows.Count > 0 Then
+        If Not batchVoucherData Is Nothing AndAlso batchVoucherData.Rows.Count > 0 Then
             bReturn = True
 
             ' A name with ID 0 and exactly one matching row gives a warning and False; two or more
             ' rows keep True. rowIndex is the form's current row, not an argument, so the warning
             ' points at that row's Batch cell.
             If Not BA.GodownInfo.Name Is Nothing AndAlso BA.GodownID = 0 Then
-                If tdv.Rows.Count = 1 Then
+                If batchVoucherData.Rows.Count = 1 Then
                     ShowMessageBox(UtilityLibrary.MessageTypes.Warning, CTModuleID.msgStockItemAlreadyInBatchExists, rowIndex, eCol.Batch)
                     bReturn = False
                 End If
             ElseIf Not BA.BatchInfo.Name Is Nothing AndAlso BA.BatchID = 0 Then
-                If tdv.Rows.Count = 1 Then
+                If batchVoucherData.Rows.Count = 1 Then
                     ShowMessageBox(UtilityLibrary.MessageTypes.Warning, CTModuleID.msgStockItemAlreadyInBatchExists, rowIndex, eCol.Batch)
                     bReturn = False
                 End If
             End If
         Else
-            tdbl.Dispose()
+            batchDetails.Dispose()
             Return False
         End If
-        tdbl.Dispose()
+        batchDetails.Dispose()
         Return bReturn
 
     End Function
@@ -218,10 +218,10 @@ Public Class frmPhysicalStock
     Protected Overrides Sub Delete()
         'Memorized Entry No need of Deleting
         If IsMemorizedEntry = True Then Exit Sub
-        Dim vw As Integer
-        vw = currentVoucherID
+        Dim voucherID As Integer
+        voucherID = currentVoucherID
 
-        If vw > 0 AndAlso Not IsMemorizedEntry Then
+        If voucherID > 0 AndAlso Not IsMemorizedEntry Then
             Dim str As String
             str = Environment.GetEnvironmentVariable("BelmevelExtConnect")
             ' Both branches store the BelmevelExtConnect value followed by the voucher ID: "True57" for
@@ -271,8 +271,8 @@ Public Class frmPhysicalStock
     ''' leaves the grid and IsVoucherModified untouched.
     ''' </summary>
     Private Sub DeleteRow(ByVal rowIndex As Integer, Optional ByVal bActivate As Boolean = True)
-        Dim q As Integer = GetProductRowIndex(rowIndex)
-        If DisplayCostAllocationForm(GetInventoryAllocationObject(q), GetBatchAllocationObject(q)) Then
+        Dim productRowIndex As Integer = GetProductRowIndex(rowIndex)
+        If DisplayCostAllocationForm(GetInventoryAllocationObject(productRowIndex), GetBatchAllocationObject(productRowIndex)) Then
             Exit Sub
         End If
         If Not DeleteDetailsRows(rowIndex) Then
@@ -461,7 +461,7 @@ Public Class frmPhysicalStock
     End Sub
 
     ''' <summary>
-    ''' The header fields come from ovh, while GetPhysicalStockObject replaces PhysicalStock with a
+    ''' The header fields come from loadedVoucher, while GetPhysicalStockObject replaces PhysicalStock with a
     ''' fresh objVoucher.CreateObject() result whose InventoryEntryList is never Nothing. The grid
     ''' is filled from that second object.
     ''' </summary>
@@ -469,38 +469,38 @@ Public Class frmPhysicalStock
         Dim tArgs As TransactionEventArgs
 
         Dim Counter As Integer
-        Dim ovh As VoucherMaster
+        Dim loadedVoucher As VoucherMaster
         ' With no object for the current ID, a temporary voucher is created and loaded as ID 0.
-        ovh = objVoucher.CreateObject(currentVoucherID)
-        If ovh Is Nothing Then
+        loadedVoucher = objVoucher.CreateObject(currentVoucherID)
+        If loadedVoucher Is Nothing Then
             objVoucher.New_Temp_Voucher()
-            ovh = objVoucher.CreateObject(0)
+            loadedVoucher = objVoucher.CreateObject(0)
         End If
         ' TryCast leaves PhysicalStock Nothing for another voucher type, but the CType calls below
         ' throw InvalidCastException in that case.
-        PhysicalStock = TryCast(ovh, PhysicalStock)
+        PhysicalStock = TryCast(loadedVoucher, PhysicalStock)
         GetPhysicalStockObject()
         pnl_AccCode.Visible = False
 
-        Me.DTP_VoucherDate.VoucherDate = CType(ovh, PhysicalStock).VoucherDate
+        Me.DTP_VoucherDate.VoucherDate = CType(loadedVoucher, PhysicalStock).VoucherDate
 
         Me.txtVoucherNo.Text = CStr(objVoucher.Voucher_Number)
 
         IsVoucherModified = False
 
 
-        Me.txt_Narration.Text = CType(ovh, PhysicalStock).Narration
+        Me.txt_Narration.Text = CType(loadedVoucher, PhysicalStock).Narration
 
         ' A missing effective date defaults to the voucher date and is written back into the
         ' voucher object, not just the control.
-        If CType(ovh, PhysicalStock).EffectiveDate = Nothing Then
-            CType(ovh, PhysicalStock).EffectiveDate = CType(ovh, PhysicalStock).VoucherDate
-            Me.DTP_Effectivedate.VoucherDate = CType(ovh, PhysicalStock).VoucherDate
+        If CType(loadedVoucher, PhysicalStock).EffectiveDate = Nothing Then
+            CType(loadedVoucher, PhysicalStock).EffectiveDate = CType(loadedVoucher, PhysicalStock).VoucherDate
+            Me.DTP_Effectivedate.VoucherDate = CType(loadedVoucher, PhysicalStock).VoucherDate
         Else
-            Me.DTP_Effectivedate.VoucherDate = CType(ovh, PhysicalStock).EffectiveDate
+            Me.DTP_Effectivedate.VoucherDate = CType(loadedVoucher, PhysicalStock).EffectiveDate
         End If
         ' Read before the early exits below; used only for the row total once the grid is filled.
-        Counter = CType(ovh, PhysicalStock).GetLastInventoryID
+        Counter = CType(loadedVoucher, PhysicalStock).GetLastInventoryID
 
         If Me.PhysicalStock Is Nothing Then Exit Sub
         ' Only the first entry is checked. An empty list, a first entry without batch allocations,
@@ -678,10 +678,10 @@ Public Class frmPhysicalStock
     Protected Overrides Sub Memorize()
         'Memorized Entry No need of Deleting
         If IsMemorizedEntry = True Then Exit Sub
-        Dim vw As Integer
-        vw = currentVoucherID
+        Dim voucherID As Integer
+        voucherID = currentVoucherID
 
-        If vw > 0 AndAlso Not IsMemorizedEntry Then
+        If voucherID > 0 AndAlso Not IsMemorizedEntry Then
             Dim str As String
             ' Same BelmevelExtDelete value as in Delete: the BelmevelExtConnect value followed by the
             ' voucher ID.

@@ -99,20 +99,20 @@ Partial Friend Class frmServiceTaxBillwiseDetails
         Dim tmpTaxAmount As Decimal
         Dim TB As New DRADEREL.TaxBillAllocation
         Dim pendingAmount As Decimal
-        Dim LParam1 As ParamServiceTaxBillWise
-        LParam1 = CType(Parameters, ParamServiceTaxBillWise)
+        Dim billWiseParams As ParamServiceTaxBillWise
+        billWiseParams = CType(Parameters, ParamServiceTaxBillWise)
 
         'Pass ZeroId to BillRefID in case of VoucherID is zero
         If Me.grd.Rows(rowIndex).CellChanged = False Then Return Nothing
 
         'Getting pendingamount bill wise
-        pendingAmount = GetPendingAmount(LParam1.VoucherID, LParam1.TaxLedgerID)
+        pendingAmount = GetPendingAmount(billWiseParams.VoucherID, billWiseParams.TaxLedgerID)
         ' After a cancel order has run, the whole tax amount is reallocated, not just the balance
         ' still open.
-        If LParam1.IsCancelOrderExecuted = True Then
-            tmpTaxAmount = LParam1.TotalTaxAmount
+        If billWiseParams.IsCancelOrderExecuted = True Then
+            tmpTaxAmount = billWiseParams.TotalTaxAmount
         Else
-            tmpTaxAmount = LParam1.BalanceTaxAmount
+            tmpTaxAmount = billWiseParams.BalanceTaxAmount
         End If
         ' A zero pending amount or a zero or negative tax amount leaves nothing to allocate, so
         ' the function returns Nothing.
@@ -144,7 +144,7 @@ Partial Friend Class frmServiceTaxBillwiseDetails
         TB.CreditAmount = 0
 
         'Filling TDS amount in draderel data object
-        If LParam1.IsDrAmount.Equals(True) Then
+        If billWiseParams.IsDrAmount.Equals(True) Then
             TB.DebitAmount = tmpTaxAmount
         Else
             TB.CreditAmount = tmpTaxAmount
@@ -162,7 +162,7 @@ Partial Friend Class frmServiceTaxBillwiseDetails
             Dim vchID As Integer
             vchID = 0
             'Checks Current Voucher ID is against Ref in any other Journal
-            vchID = LParam1.VoucherID ''Get VoucherID from Back Page 
+            vchID = billWiseParams.VoucherID ''Get VoucherID from Back Page 
             ' Use in a receipt takes precedence over use as a new reference in a journal. Only
             ' when neither applies does the row stay an against reference.
             If (HasServiceTaxUseInReceipt(vchID) = True) Then
@@ -182,11 +182,11 @@ Partial Friend Class frmServiceTaxBillwiseDetails
 
     Private Function GetPendingAmount(ByVal VouchersID As Integer, ByVal TaxLedgerID As Integer, Optional ByVal ServiceTaxAmount As Decimal = 0, Optional ByVal BillName As String = "") As Decimal
         Dim PendingAmount As Decimal = 0
-        Dim Tmp_DrCr As Boolean
+        Dim isDebit As Boolean
         Dim LParam As ParamServiceTaxBillWise
         LParam = CType(Parameters, ParamServiceTaxBillWise)
 
-        Tmp_DrCr = IIf(LParam.DrCrType = UCase(Trim(Dr)), True, False)
+        isDebit = IIf(LParam.DrCrType = UCase(Trim(Dr)), True, False)
 
         ' On the cancel-order path, the saved bill tax details are read back from the database.
         If LParam.IsCancelOrderExecuted = True Then
