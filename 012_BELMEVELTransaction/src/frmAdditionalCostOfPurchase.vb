@@ -342,10 +342,9 @@ Public Class frmAdditionalCostOfPurchase
             Else
                 Exit Sub
             End If
-            ' The voucher is identified by the text in txtVoucherNo together with CInt(Me.ID), so
-            ' both must still describe the loaded voucher. A non-numeric ID throws into the Catch,
-            ' which leaves the form open.
-            Common.DeleteVoucher(Me.txtVoucherNo.Text, "FromDeleteVoucher", CInt(Me.ID), Me.sFormID.Trim, EnumVoucherType.CostOfPurchase)
+            ' The voucher is identified by the text in txtVoucherNo together with Me.ID, so
+            ' both must still describe the loaded voucher.
+            Common.DeleteVoucher(Me.txtVoucherNo.Text, "FromDeleteVoucher", Me.ID, Me.sFormID.Trim, EnumVoucherType.CostOfPurchase)
             Me.FormClosing()
             Me.Close()
             Dim dtAfter As Date = System.DateTime.Now

@@ -484,7 +484,7 @@ Public Class frmPhysicalStock
 
         Me.DTP_VoucherDate.VoucherDate = CType(loadedVoucher, PhysicalStock).VoucherDate
 
-        Me.txtVoucherNo.Text = CStr(objVoucher.Voucher_Number)
+        Me.txtVoucherNo.Text = objVoucher.Voucher_Number
 
         IsVoucherModified = False
 

@@ -32,7 +32,7 @@ Public Class frmPrintPreviewSVG
         ' The name must match the item Name set in the designer.
         Me.BarManager1.Items.Item("bbiSetup").Visibility = BarItemVisibility.Always
         ' PopupControlContainer1_Click has no Handles clause, so this is its only hookup.
-        AddHandler (DirectCast(Me.PopupControlContainer1, BELMEVEL.UI.Controls.MultiPagePopup2)).PopupCancelClick, AddressOf PopupControlContainer1_Click
+        AddHandler Me.PopupControlContainer1.PopupCancelClick, AddressOf PopupControlContainer1_Click
 
         Me.Bar3.GetVisibleLinks()
 
