@@ -397,7 +397,7 @@ Imports System.IO
     ' Support for the Fixed Columns menu
     Public Function CreateCheckItem(ByVal caption As String, ByVal column As GridColumn, ByVal style As FixedStyle, ByVal image As Image) As DXMenuCheckItem
         ' The item starts checked when the column is already fixed with this style.
-        Dim item As DXMenuCheckItem = New DXMenuCheckItem(caption, CType(column.Fixed = style, Boolean), image, New EventHandler(AddressOf OnFixedClick))
+        Dim item As DXMenuCheckItem = New DXMenuCheckItem(caption, column.Fixed = style, image, New EventHandler(AddressOf OnFixedClick))
         item.Tag = New MenuInfo(column, style)
         Return item
     End Function
