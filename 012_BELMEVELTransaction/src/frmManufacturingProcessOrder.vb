@@ -391,14 +391,12 @@ Partial Public Class frmManufacturingProcessOrder
     Private Function GetVoucherId(ByVal VouchersId As Integer, ByVal LedgerId As Integer) As Integer
         Dim dtVoucherId As DataTable
         Dim rowCount As Integer
-        Dim voucherId As Integer
         Dim sSQL As String = "SELECT vl.VoucherID FROM NEWVOUCHERSLEDGERS vl WHERE vl.voucherid= " & VouchersId & " AND vl.LedgerID=" & LedgerId
 
         dtVoucherId = CacheManager.GetCachedDataTableFromString(sSQL, "ID", "VoucherId")
         rowCount = dtVoucherId.Rows.Count
         If rowCount = 1 Then
-            voucherId = dtVoucherId.Rows(0)(0)
-            Return voucherId
+            Return dtVoucherId.Rows(0)(0)
         Else
             Return 0
         End If

@@ -155,7 +155,6 @@ Partial Public Class frmPOSPaymentOptions
     Private Function GetTenderTypeDataTable() As DataTable
 
         Dim sSelectSQL As String
-        Dim dtPopulate As DataTable
 
         Dim sSalesTypeCodeField As String
         Dim sSalesTypeDescField As String
@@ -166,8 +165,7 @@ Partial Public Class frmPOSPaymentOptions
         sSelectSQL = "SELECT DISTINCT " + sSalesTypeCodeField + ", " + sSalesTypeDescField + _
                             " FROM SALESTYPE WHERE " + sSalesTypeCodeField + " in (1,2,3) " + "Order by " + sSalesTypeCodeField
 
-        dtPopulate = General.GetDataTable(sSelectSQL)
-        Return dtPopulate
+        Return General.GetDataTable(sSelectSQL)
     End Function
 
     Private Sub BeforeLoad()

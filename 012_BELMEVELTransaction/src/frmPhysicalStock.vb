@@ -567,13 +567,11 @@ Public Class frmPhysicalStock
     ''' </summary>
     Private Function GetInventoryAllocationObject(ByVal iRow As Integer) As InventoryAllocation
         'returns the inventory allocation object from the physicalstock object for the 'iRow'
-        Dim ob As InventoryAllocation
 
         'This check is just for safty purpose and this function will have current row as enduser can do only one modification.
         iRow = GetProductRowIndex_SI(iRow)
         If iRow >= 0 AndAlso iRow < PhysicalStock.InventoryEntryList.Count Then
-            ob = PhysicalStock.InventoryEntryList.Item(iRow)
-            Return ob
+            Return PhysicalStock.InventoryEntryList.Item(iRow)
         End If
     End Function
 

@@ -211,10 +211,8 @@ Partial Friend Class frmServiceTaxBillwiseDetails
     ''' </summary>
     Public Function GetPendingBillsDataTableForTDS(ByVal LedgerID As Integer, ByVal dRow As Integer, ByVal VouchDate As DateTime, ByVal IsDr As Boolean, Optional ByVal VouchersID As Integer = 0) As DataTable
         'Changed so that we can get details from Database at the time of uncancel of service tax voucher.
-        Dim dtPendingForProductID As DataTable
         ' VouchersID defaults to 0 when the caller gives no voucher.
-        dtPendingForProductID = PendingBillBalanceTotalByProductId(LedgerID, dRow, VouchersID)
-        Return dtPendingForProductID
+        Return PendingBillBalanceTotalByProductId(LedgerID, dRow, VouchersID)
     End Function
 
     Private Sub GetTotal(ByVal rowIndex As Integer)

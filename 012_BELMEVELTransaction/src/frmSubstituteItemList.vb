@@ -83,14 +83,12 @@ Partial Public Class frmSubstituteItemList
 
     Private Function GetDatatableForSubstitueItems() As DataTable
         Dim strSQL As String = Nothing
-        Dim dt As DataTable = Nothing
         ' AllocateSubstituteItem reads cells by position: 0 ItemID, 1 ItemCode, 2 Itemname, 3
         ' StockGroupID, 4 Amount. Reordering these columns changes what gets allocated. Amount
         ' starts at 0 for every row, so only rows the user edits are allocated.
         strSQL = "SELECT ItemID,ItemCode,Itemname,StockGroupID,0 as Amount,'N' as IsSelected  from tblItems WHERE AllocatedID=-3"
 
-        dt = Me.mconBELMEVELConnection.SQLExecuteDataTable(strSQL)
-        Return dt
+        Return Me.mconBELMEVELConnection.SQLExecuteDataTable(strSQL)
 
     End Function
 
