@@ -1285,9 +1285,9 @@ Partial Public Class frmStockJournal
         ActiveGrid = "grd2"
         Dim ClassAllocations As DRADEREL.InventoryAllocation
         ' Rows 0 to 3 are header rows and are skipped here.
-        If Me.grd2.ActiveColIndex = 3 AndAlso Me.grd2.ActiveRowIndex >= 4 Then
+        If Me.grd2.ActiveColIndex = eCol.Batch AndAlso Me.grd2.ActiveRowIndex >= 4 Then
 
-            ClassAllocations = GetInventoryObject(CInt(Me.grd2.Item(Me.grd2.ActiveRowIndex, 0).Tag), Me.grd2)
+            ClassAllocations = GetInventoryObject(CInt(Me.grd2.Item(Me.grd2.ActiveRowIndex, eCol.Hidden).Tag), Me.grd2)
         End If
     End Sub
 
@@ -1361,10 +1361,10 @@ Partial Public Class frmStockJournal
 
         ' Header rows 0 to 3 and the Quantity column (6) skip the allocation lookup.
         If Me.grd1.ActiveRowIndex > 3 Then
-            If Me.grd1.ActiveColIndex = 6 Then
+            If Me.grd1.ActiveColIndex = eCol.Quantity Then
                 Exit Sub
             End If
-            ClassAllocations = GetInventoryObject(CInt(Me.grd1.Item(Me.grd1.ActiveRowIndex, 0).Tag), Me.grd1)
+            ClassAllocations = GetInventoryObject(CInt(Me.grd1.Item(Me.grd1.ActiveRowIndex, eCol.Hidden).Tag), Me.grd1)
         End If
 
     End Sub
