@@ -47,7 +47,7 @@ Partial Public Class BaseSmartList
     Private SLI As BELMEVEL.Reports.ISmartListReport
     Private defaultFileName As String
     Private ra As ReportAddInAttribute
-    Private v As SmartListViews
+    Private viewKind As SmartListViews
     ''' <summary>
     ''' Export To The File In Question
     ''' </summary>

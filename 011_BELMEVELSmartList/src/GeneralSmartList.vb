@@ -58,19 +58,19 @@ Module GeneralSmartList
     ''' </summary>
     Friend Function GetBaseCurrencyFormatString()
         'rounded off to Decimal of base currency
-                Dim Str As New StringBuilder
-                Str.Append("0")
+                Dim numberFormat As New StringBuilder
+                numberFormat.Append("0")
                 If Val(ExecuteScalarSQL("Select Decimals from Currency where Symbol = '" & Replace(BaseCurrency, "'", "''") & "'", gTDSConnection)) > 0 Then
-                    Str.Append(".")
+                    numberFormat.Append(".")
                     Dim count As Integer = 0
                     While True
                         If count >= Val(ExecuteScalarSQL("Select Decimals from Currency where Symbol = '" & Replace(BaseCurrency, "'", "''") & "'", gTDSConnection)) Then
                             Exit While
                         End If
-                        Str.Append("0")
+                        numberFormat.Append("0")
                         count += 1
                     End While
                 End If
-        Return Str.ToString
+        Return numberFormat.ToString
     End Function
 End Module
