@@ -128,7 +128,7 @@ Public Class DlgCRSerialNumberDetails
     ''' </summary>
     Private Sub FillSerialNoCombo()
         Dim datRdr As ADODB.Recordset
-        Dim str As String
+        Dim listKey As String
 
         Dim ID As Integer = Me.cboStockItem.SelectedValue
         If ID = Integer.MinValue Then
@@ -144,13 +144,13 @@ Public Class DlgCRSerialNumberDetails
         Me.cboSerialNo.DropDownItems.Add(New AutoCompleteComboItem(GetLocaleString(eMsg.MSG_ITEM_ALL, True), Integer.MinValue))
 
         ' For example, ID 42 gives the key "STOCKITEM:LIST:SERIALNUMBER|42|".
-        str = "STOCKITEM:LIST:SERIALNUMBER|" & ID & "|"
+        listKey = "STOCKITEM:LIST:SERIALNUMBER|" & ID & "|"
 
         ' These must match the loop below, which reads Fields(0) as the value and Fields(1) as
         ' the display text.
         Const iDBID As Integer = 0
         Const iDBValue As Integer = 1
-        datRdr = WCLcs.WCLProvider.GetList(str, iDBID, iDBValue)
+        datRdr = WCLcs.WCLProvider.GetList(listKey, iDBID, iDBValue)
         ' A Nothing recordset leaves only the "all" entry.
         If Not (datRdr Is Nothing) Then
             With datRdr

@@ -220,9 +220,9 @@ Partial Public Class DlgCRStockAgeing
         ' values, each followed by a Tab.
         grd.Tag = "0" + Utilities.Chr(Keys.Tab) + cUIOptionsDef + Utilities.Chr(Keys.Tab)
         ' Only row 1 is read, since row 0 holds the column headings.
-        Dim colAp1 As String = grd.getRangeData(1, 0, 1, 0, Utilities.Chr(Keys.Tab), Chr(96), False, True)
-        Dim colAp2 As String = grd.getRangeData(1, 1, 1, 1, Utilities.Chr(Keys.Tab), Chr(96), False, True)
-        grd.Tag += colAp1 + Utilities.Chr(Keys.Tab) + colAp2 + Utilities.Chr(Keys.Tab)
+        Dim fromDays As String = grd.getRangeData(1, 0, 1, 0, Utilities.Chr(Keys.Tab), Chr(96), False, True)
+        Dim toDays As String = grd.getRangeData(1, 1, 1, 1, Utilities.Chr(Keys.Tab), Chr(96), False, True)
+        grd.Tag += fromDays + Utilities.Chr(Keys.Tab) + toDays + Utilities.Chr(Keys.Tab)
 
         ' Replace cUIOption default strings to nothing
         grd.ReplaceUIOptionODefStr()

@@ -231,7 +231,7 @@ Imports DRADEREL
         Dim formBulkAmount As Double
         Dim formOwnedLedger As String = "<font color=red>Outstanding</font>"
         Dim lastLedger As String = "<font color=red>Some unexpected Error has occured</font>"
-        Dim ledgerID1 As Integer
+        Dim rowLedgerID As Integer
         Dim formOwnedID As Integer = 0
         Dim formBulkID As Integer = 0
         Dim formText As String
@@ -247,7 +247,7 @@ Imports DRADEREL
         Dim formBulkedQuantity As Double
         Dim formReceivedNo As String = ""
         Dim vt As String
-        Dim vouchersID1 As Integer
+        Dim rowVouchersID As Integer
 
 
         sb.Append("<table style=""width:100%;"">" & vbCrLf)
@@ -269,9 +269,9 @@ Imports DRADEREL
             voucherAmount = CType(sd.Item("VoucherAmount"), Double)
 
             transactionAmount = CType(sd.Item("Amount"), Double)
-            ledgerID1 = CType(sd.Item("LedgerID"), Integer)
+            rowLedgerID = CType(sd.Item("LedgerID"), Integer)
 
-            If ledgerID1 <> CSTLedgerID Then
+            If rowLedgerID <> CSTLedgerID Then
                 lastLedger = IIf(lastLedger = sd.Item("Narration").ToString(), "Same Ledger", sd.Item("Narration").ToString())
                 ledgerText = CType(sd.Item("Name"), String)
                 ledgerWiseVar = (transactionAmount * 100) / voucherAmount
@@ -280,7 +280,7 @@ Imports DRADEREL
                 ledgerWiseVar = 0.0
             End If
             voucherDate = CType(sd.Item("VoucherDate"), DateTime)
-            vouchersID1 = sd.Item("VouchersID")
+            rowVouchersID = sd.Item("VouchersID")
             sb.Append("<tr>")
             sb.Append("<td style=""text-align:left"" height=""25"">" & vbCrLf)
 
@@ -290,7 +290,7 @@ Imports DRADEREL
             sb.Append(vt)
             isFound = False
             If vt = "GSIVA" Or vt = "CSIVA" Then
-                If ledgerID1 <> CSTLedgerID Then
+                If rowLedgerID <> CSTLedgerID Then
                     formBulkAmount = 0
                     formBulkID = sd.Item("LedgerID")
                     formBulkVouchersID = 0
@@ -304,7 +304,7 @@ Imports DRADEREL
                     isFormBulk = True
                     formBulkedQuantity = 0.0
 
-                    If ledgerID1 <> CSTLedgerID Then
+                    If rowLedgerID <> CSTLedgerID Then
                         ledgerWise += formAmount
                         ledgerWiseStr = formText
                     End If
@@ -324,7 +324,7 @@ Imports DRADEREL
 
                 formText = formAmount.ToString("0,0.00")
 
-                If ledgerID1 <> CSTLedgerID Then
+                If rowLedgerID <> CSTLedgerID Then
                     ledgerWise += formAmount
                     ledgerWiseStr = formText
                 End If
@@ -340,7 +340,7 @@ Imports DRADEREL
             sb.Append("<table style=""border-collapse:collapse;"" style=""text-decoration:underline; cursor:hand"" id=""" & cntr & """ >")
 
             sb.Append("<tr height=""20""><td><b>TRX Type</b></td><td><b>TRX No</b></td><td><b>Date</td><td align=""right"" colspan=""2""><b>Value</b></td></tr>")
-            If ledgerID1 <> sGSalesReceipt Then
+            If rowLedgerID <> sGSalesReceipt Then
                 sb.Append("<tr>")
                 sb.Append("<td height=""20"">Sales Receipt</td>")
                 sb.Append("<td ></td>")
@@ -369,16 +369,16 @@ Imports DRADEREL
                 sb.Append("</tr>")
             End If
             sql = VouchersData.SelectQuery & VouchersData.JoinQuery & " where tblTwosidedData.LedgerID=" & CSTLedgerID
-            sql &= " and tblVouchers.RefNo='" & vouchersID1 & "'"
+            sql &= " and tblVouchers.RefNo='" & rowVouchersID & "'"
             Dim cstReader As System.Data.SqlClient.SqlDataReader = GetRecordsDR(sql, "tblVouchers.VouchersID")
-            Dim tempValue As Double = 0.0
+            Dim furtherCstAmount As Double = 0.0
             While cstReader.Read()
                 If cstReader.Item("LedgerId") = CSTLedgerID Then
-                    tempValue += CType(cstReader.Item("Amount"), Double)
+                    furtherCstAmount += CType(cstReader.Item("Amount"), Double)
                 End If
             End While
             If isFormOwned Then
-                sb.Append("<tr><td>Further CST</td><td width=20>" & formOwnedVouchersID & "</td><td align=center>" & formOwnedVoucherDate.ToString("dd-MMM-yyyy") & "</td><td align=right>" & tempValue.ToString("0,0.00"))
+                sb.Append("<tr><td>Further CST</td><td width=20>" & formOwnedVouchersID & "</td><td align=center>" & formOwnedVoucherDate.ToString("dd-MMM-yyyy") & "</td><td align=right>" & furtherCstAmount.ToString("0,0.00"))
                 sb.Append("</td></tr>")
             End If
 

@@ -56,13 +56,13 @@ Public Class frmBalanceSheet
                                                              Next
                                                              Return rows
                                                          End Function
-        Dim a As List(Of Row) = sideRows(first), b As List(Of Row) = sideRows(second)
+        Dim firstRows As List(Of Row) = sideRows(first), secondRows As List(Of Row) = sideRows(second)
         grd.RowCount = 0
         If vertical Then
             grd.ColCount = If(percent, 3, 2)
-            grd.RowCount = a.Count + b.Count + 2
+            grd.RowCount = firstRows.Count + secondRows.Count + 2
             Dim i As Integer = 1
-            For Each side As KeyValuePair(Of Column, List(Of Row)) In {New KeyValuePair(Of Column, List(Of Row))(first, a), New KeyValuePair(Of Column, List(Of Row))(second, b)}
+            For Each side As KeyValuePair(Of Column, List(Of Row)) In {New KeyValuePair(Of Column, List(Of Row))(first, firstRows), New KeyValuePair(Of Column, List(Of Row))(second, secondRows)}
                 grd.Alpha(i, 1) = side.Key.columnName
                 grd.Float(i, 2) = side.Key.Total
                 i += 1
@@ -78,8 +78,8 @@ Public Class frmBalanceSheet
             If percent Then grd.Alpha(0, 3) = "%"
         Else
             grd.ColCount = 4
-            grd.RowCount = Math.Max(a.Count, b.Count)
-            For Each side As KeyValuePair(Of Integer, List(Of Row)) In {New KeyValuePair(Of Integer, List(Of Row))(1, a), New KeyValuePair(Of Integer, List(Of Row))(3, b)}
+            grd.RowCount = Math.Max(firstRows.Count, secondRows.Count)
+            For Each side As KeyValuePair(Of Integer, List(Of Row)) In {New KeyValuePair(Of Integer, List(Of Row))(1, firstRows), New KeyValuePair(Of Integer, List(Of Row))(3, secondRows)}
                 For i As Integer = 0 To side.Value.Count - 1
                     grd.Alpha(i + 1, side.Key) = side.Value(i).Name
                     grd.Float(i + 1, side.Key + 1) = side.Value(i).Amount

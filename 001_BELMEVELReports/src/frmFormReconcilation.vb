@@ -261,9 +261,9 @@ Imports CSLCommon.Interface
     ''' login id is passed along with the date.
     ''' </summary>
     Private Sub UpdateRecords(ByVal VchId As String, ByVal BankDate As Date)
-        Dim str As String
-        str = BELMEVELSql.SpUpdateBankDate(VchId, BankDate, App.LoginID)
-        SQLHelper.ExecuteNonQuery(str)
+        Dim sql As String
+        sql = BELMEVELSql.SpUpdateBankDate(VchId, BankDate, App.LoginID)
+        SQLHelper.ExecuteNonQuery(sql)
     End Sub
 
     Public Sub UpdateReport() Implements BELMEVEL.IReportForm.UpdateReport
