@@ -63,17 +63,17 @@
     Private Sub frmCustomize_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '> Stock Item Name
         If TypeOf cboStockItem Is UI.Controls.AutoCompleteCombo Then
-            CType(cboStockItem, UI.Controls.AutoCompleteCombo)._kwlType = UI.Controls.AutoCompleteCombo.eKeywordListType.STK_ITEM
+            cboStockItem._kwlType = UI.Controls.AutoCompleteCombo.eKeywordListType.STK_ITEM
         End If
         MiscGUI.FillListUT(cboStockItem.Items, gCon, SQLStatement.USERTABLE1.gSQL_LoadStocks)
         '> Account Name
         If TypeOf cboAppName Is UI.Controls.AutoCompleteCombo Then
-            CType(cboAppName, UI.Controls.AutoCompleteCombo)._kwlType = UI.Controls.AutoCompleteCombo.eKeywordListType.ACC_NAME
+            cboAppName._kwlType = UI.Controls.AutoCompleteCombo.eKeywordListType.ACC_NAME
         End If
         MiscGUI.FillListUT(cboAppName.Items, gCon, SQLAppData.gSQLLoadAccountNames)
         '> Stock Item Name in Application
         If TypeOf cboAppStkItemName Is UI.Controls.AutoCompleteCombo Then
-            CType(cboAppStkItemName, UI.Controls.AutoCompleteCombo)._kwlType = UI.Controls.AutoCompleteCombo.eKeywordListType.APP_ITEM
+            cboAppStkItemName._kwlType = UI.Controls.AutoCompleteCombo.eKeywordListType.APP_ITEM
         End If
         MiscGUI.FillListUT(cboAppStkItemName.Items, gCon, SQLAppData.gSQL_LoadStockItemNames)
 
@@ -93,7 +93,7 @@
 
     Private Sub FillAppStockItemName()
         If TypeOf cboAppName Is UI.Controls.AutoCompleteCombo Then
-            CType(cboAppName, UI.Controls.AutoCompleteCombo)._kwlType = UI.Controls.AutoCompleteCombo.eKeywordListType.STK_ITEM
+            cboAppName._kwlType = UI.Controls.AutoCompleteCombo.eKeywordListType.STK_ITEM
         End If
         With cboAppName
             If .Text = vbNullString Then
@@ -109,7 +109,7 @@
 
     Private Sub FillAppName()
         If TypeOf cboAppStkItemName Is UI.Controls.AutoCompleteCombo Then
-            CType(cboAppStkItemName, UI.Controls.AutoCompleteCombo)._kwlType = UI.Controls.AutoCompleteCombo.eKeywordListType.ACC_NAME
+            cboAppStkItemName._kwlType = UI.Controls.AutoCompleteCombo.eKeywordListType.ACC_NAME
         End If
         With cboAppStkItemName
             If .Text = vbNullString Then
