@@ -23,10 +23,7 @@ Public Class DepreciationData
         dt = GetDepreciationLedgerDataTable()
 
         Dim OutRows As RowCollection = Me.GetDepreciationRows
-        Dim DtReturn As DataTable = MakeDataTable.GetDataTable(OutRows, dt)
-
-
-        Return DtReturn
+        Return MakeDataTable.GetDataTable(OutRows, dt)
     End Function
 
     ''' <summary>

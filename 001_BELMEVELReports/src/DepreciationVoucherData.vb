@@ -35,10 +35,7 @@ Public Class DepreciationVoucherData
 
 
         End If
-        Dim DtReturn As DataTable = MakeDataTable.GetDataTable(OutRows, dt)
-
-
-        Return DtReturn
+        Return MakeDataTable.GetDataTable(OutRows, dt)
     End Function
 
     ''' <summary>

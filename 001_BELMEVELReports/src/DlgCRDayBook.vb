@@ -82,11 +82,7 @@ Imports BELMEVEL.UI.Controls
     ''' </summary>
     Public Function GetObjectToSerialize() As Object Implements IReportCustomizeDialog.GetObjectToSerialize
 
-        Dim objDayBook As ParamDayBook
-
-        objDayBook = CType(DisplayOptions.Clone(), ParamDayBook)
-
-        Return objDayBook
+        Return CType(DisplayOptions.Clone(), ParamDayBook)
 
     End Function
 

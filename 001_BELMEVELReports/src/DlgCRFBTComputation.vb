@@ -49,12 +49,7 @@ Imports BELMEVEL.UI.Controls
     ''' </summary>
     Public Function GetObjectToSerialize() As Object Implements IReportCustomizeDialog.GetObjectToSerialize
 
-        Dim objCustomize As ParamFBT
-
-
-        objCustomize = CType(DisplayOptions.Clone(), ParamFBT)
-
-        Return objCustomize
+        Return CType(DisplayOptions.Clone(), ParamFBT)
 
     End Function
 
