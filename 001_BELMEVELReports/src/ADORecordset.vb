@@ -12,6 +12,6 @@ Public Class ADORecordset
 
     ''' <summary>Closes the recordset if it is open.</summary>
     Public Sub CloseRecordset()
-        If State <> 0 Then Close()
+        If State <> ADODB.ObjectStateEnum.adStateClosed Then Close()
     End Sub
 End Class

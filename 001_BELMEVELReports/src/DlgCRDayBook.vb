@@ -228,7 +228,7 @@ Imports BELMEVEL.UI.Controls
         Else
             ' Else case where some Cost Centre(s) have been selected
 
-            If (ColStore.Length Mod 3 = 0) Then
+            If (ColStore.Length Mod CONST_DATARECORDCATEGORYBOUND = 0) Then
                 ' ColStore is a flat array of records, each CONST_DATARECORDCATEGORYBOUND fields
                 ' long.
                 Dim iLoopVar As Integer
