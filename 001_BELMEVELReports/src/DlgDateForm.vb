@@ -261,7 +261,7 @@ End Module
         For Each row In rows
             ' Periods missing from data are skipped.
             If data.ContainsKey(row.Period) Then
-                Dim groupByRow As BELMEVEL.Reports.Collection.AgeingAnalysis.Row = CType(data.Item(row.Period), Object)
+                Dim groupByRow As BELMEVEL.Reports.Collection.AgeingAnalysis.Row = data.Item(row.Period)
                 For Each item As BELMEVEL.Reports.Collection.AgeingAnalysis.Item In groupByRow.Items()
                     Dim ValueToConvert As Decimal = (item.PeriodAmount / Multipler)
                     ' Math.Round uses banker's rounding, so with 0 places 2.5 becomes 2 and
