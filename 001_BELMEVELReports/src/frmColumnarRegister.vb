@@ -141,11 +141,11 @@ Partial Public Class frmColumnarRegister
     Dim dStartrow As Integer
     Dim sReportNature As String
 
-    Private Sub frmSalesPurchaseRegister_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub frmColumnarRegister_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
     End Sub
 
-    Private Sub frmSalesPurchaseRegister_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
+    Private Sub frmColumnarRegister_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
 
     End Sub
 

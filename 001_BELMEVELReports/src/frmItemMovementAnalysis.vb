@@ -227,7 +227,7 @@ Partial Public Class frmItemMovementAnalysis
 #End Region
 
 #Region "Events"
-    Private Sub frmROItemMovementAnalysis_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub frmItemMovementAnalysis_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
         Customize()
 
@@ -238,7 +238,7 @@ Partial Public Class frmItemMovementAnalysis
         mObjMenu.RestoreToolbar()
     End Sub
     'Handles resizing of the form
-    Private Sub frmROItemMovementAnalysis_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
+    Private Sub frmItemMovementAnalysis_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
 
         Try
         Catch

@@ -224,7 +224,7 @@ Imports DevExpress.XtraTreeList
     ''' KeyData includes modifier keys, so only a bare Escape or a bare F5 matches; Shift+F5 does
     ''' nothing.
     ''' </summary>
-    Private Sub frmMfgProcess_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frmMfgOrderComparision_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         Select Case e.KeyData
             Case Keys.Escape : Me.Close()
             Case Keys.F5 : RefreshData()
@@ -235,7 +235,7 @@ Imports DevExpress.XtraTreeList
     ''' The first data load happens here. Errors are reported by RefreshData and do not stop the
     ''' form from opening.
     ''' </summary>
-    Private Sub frmMfgProcess_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMfgOrderComparision_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.RefreshData()
 

@@ -485,13 +485,13 @@ Partial Public Class frmMfgOrderDetails
 #End Region
 
 #Region " Form Events "
-    Private Sub frmMfgProcess_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frmMfgOrderDetails_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
     End Sub
 
     ''' <summary>
     ''' MdiParent is set before Customize so the form opens inside the main window.
     ''' </summary>
-    Private Sub frmMfgProcess_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMfgOrderDetails_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         MyBase.MdiParent = App.MainForm
         Customize()
     End Sub

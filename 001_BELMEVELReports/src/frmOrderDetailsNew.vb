@@ -164,17 +164,17 @@ Public Class frmOrderDetails
     ''' InitialiseGrid runs first, then the resize handler is called directly, so the first layout
     ''' uses the initialised grid rather than waiting for the user to resize the window.
     ''' </summary>
-    Private Sub frmNewOrderDetails_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub frmOrderDetails_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         'Sets properties for the Newly created Grid Control
         InitialiseGrid()
 
         'Report Columns are not properly displayed with extra space. So, Resize Event is called 
         'on Form Load to display the window in correct size.
-        Me.frmNewOrderDetails_Resize(Me, New System.EventArgs)
+        Me.frmOrderDetails_Resize(Me, New System.EventArgs)
 
     End Sub
 
-    Private Sub frmNewOrderDetails_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
+    Private Sub frmOrderDetails_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
         ResizeCtrl()
     End Sub
 

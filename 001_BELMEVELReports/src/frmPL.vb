@@ -105,7 +105,7 @@ Partial Public Class frmPL
     ''' FormLoading stays True for the whole setup so code reading it can tell the grid is still
     ''' being configured. There is no Try/Finally, so an exception here leaves it True.
     ''' </summary>
-    Private Sub frmProfitLoss_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPL_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         FormLoading = True
         Dim strReports As String
         strReports = String.Empty
@@ -134,7 +134,7 @@ Partial Public Class frmPL
     End Sub
 
 
-    Private Sub frmProfitLoss_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
+    Private Sub frmPL_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
     End Sub
 
 
@@ -272,7 +272,7 @@ Partial Public Class frmPL
     ''' <summary>
     ''' Ctrl+D only flips ShowDetailed; nothing here redraws the grid.
     ''' </summary>
-    Private Sub frmProfitLoss_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frmPL_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If e.Control AndAlso e.KeyValue = System.Windows.Forms.Keys.D Then DisplayOptions.ShowDetailed = Not DisplayOptions.ShowDetailed
     End Sub
 

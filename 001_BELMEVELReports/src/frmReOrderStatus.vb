@@ -117,12 +117,12 @@ Public Class frmReOrderStatus
         End With
     End Sub
 
-    Private Sub frmNewReOrderStatus_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub frmReOrderStatus_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
         CustomizeView()
 
     End Sub
-    Private Sub frmNewReOrderStatus_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
+    Private Sub frmReOrderStatus_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
         Dim oGrid As GridExtensions.MyGridControl
         Dim iTotalWidth As Integer
 

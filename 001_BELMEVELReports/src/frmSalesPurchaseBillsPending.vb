@@ -207,7 +207,7 @@ Public Class frmSalesPurchaseBillsPending
 
     Public Sub ExpandPurchaseSalePending(ByVal lRow As Integer, ByRef rows As Collection.SalePending.VoucherRowCollection)
     End Sub
-    Private Sub frmNewPurcandSalesBillPending_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSalesPurchaseBillsPending_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim oStyle As GridExtensions.Formatting
 
         oStyle = New GridExtensions.Formatting
@@ -218,7 +218,7 @@ Public Class frmSalesPurchaseBillsPending
         CustomizeView()
 
     End Sub
-    Private Sub frmNewPurcandSalesBillPending_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
+    Private Sub frmSalesPurchaseBillsPending_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
         Dim oGrid As GridExtensions.MyGridControl
         Dim iTotalWidth As Integer
         Dim TempWidth As Integer
@@ -244,7 +244,7 @@ Public Class frmSalesPurchaseBillsPending
     ''' <summary>
     ''' Handles both grd.KeyDown and the form's KeyDown. Keys pressed in grd also reach grd_KeyDown.
     ''' </summary>
-    Private Sub frmNewPurcandSalesBillPending_KeyDown(ByVal eventSender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grd.KeyDown, MyBase.KeyDown
+    Private Sub frmSalesPurchaseBillsPending_KeyDown(ByVal eventSender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grd.KeyDown, MyBase.KeyDown
 
     End Sub
 
