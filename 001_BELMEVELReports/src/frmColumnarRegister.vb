@@ -226,13 +226,13 @@ Partial Public Class frmColumnarRegister
                 Dim iLedID, iID, colIndex, rowIndex, i As Integer, bSameRow As Boolean
                 'It help in executing the report when the f9 is pressed in last blank row otherwise it will display error message.
                 'This was happening as cell value was non-numeric
-                Dim CellValue As String = CType(grd.Item(grd.CurrentCell.RowIndex, 1), String)
+                Dim CellValue As String = CType(grd.Item(grd.CurrentCell.RowIndex, ECOL.ID), String)
                 ' Row 0 is never drilled into.
                 If grd.CurrentCell.RowIndex >= 1 AndAlso IsIDColumn(grd.CurrentCell.ColIndex) Then
                     SetCursor(enumCursor.wait, Me)
                     ' Val turns blank or non-numeric text into 0, so a blank last row gives ID 0
                     ' instead of an error.
-                    iID = Val(CType(grd.Item(grd.CurrentCell.RowIndex, 1), System.String))
+                    iID = Val(CType(grd.Item(grd.CurrentCell.RowIndex, ECOL.ID), System.String))
                     ''Once you have got both the rowindex and the ledger, find the
                     ''corresponding ID reading from down to up
                     For colIndex = grd.CurrentCell.ColIndex - 1 To 0 Step -1
