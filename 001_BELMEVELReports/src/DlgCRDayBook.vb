@@ -82,11 +82,7 @@ Imports BELMEVEL.UI.Controls
     ''' </summary>
     Public Function GetObjectToSerialize() As Object Implements IReportCustomizeDialog.GetObjectToSerialize
 
-        Dim objDayBook As ParamDayBook
-
-        objDayBook = CType(DisplayOptions.Clone(), ParamDayBook)
-
-        Return objDayBook
+        Return CType(DisplayOptions.Clone(), ParamDayBook)
 
     End Function
 
@@ -232,7 +228,7 @@ Imports BELMEVEL.UI.Controls
         Else
             ' Else case where some Cost Centre(s) have been selected
 
-            If (ColStore.Length Mod 3 = 0) Then
+            If (ColStore.Length Mod CONST_DATARECORDCATEGORYBOUND = 0) Then
                 ' ColStore is a flat array of records, each CONST_DATARECORDCATEGORYBOUND fields
                 ' long.
                 Dim iLoopVar As Integer
