@@ -727,7 +727,7 @@ namespace Dashboard.Windows.Forms
 			// reset internal property
 
 			this.backgroundAlpha = 255;
-			return (Image)newBitmap;
+			return newBitmap;
 		}
 		/// <summary>
 		/// Header and brush are refreshed on every call. The body fill is skipped while collapsing
