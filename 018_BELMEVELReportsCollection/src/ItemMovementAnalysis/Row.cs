@@ -61,9 +61,7 @@ namespace BELMEVEL.Reports.Collection.ItemMovementAnalysis {
         /// rows.
         /// </summary>
         public override string ToString() {
-            string str = "";
-
-            return str;
+            return "";
         }
 
         #region IComparable Members

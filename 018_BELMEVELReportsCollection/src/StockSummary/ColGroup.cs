@@ -141,7 +141,6 @@ namespace BELMEVEL.Reports.Collection.StockSummary
         /// </summary>
         public override string ToString()
         {
-            string strRetVal;
             StringBuilder strSBuilder = new StringBuilder();
 
             strSBuilder.Append(this.mID);
@@ -168,8 +167,7 @@ namespace BELMEVEL.Reports.Collection.StockSummary
             strSBuilder.Append(this.mClosing.ToString());
             strSBuilder.Append(Environment.NewLine);
 
-            strRetVal = strSBuilder.ToString();
-            return strRetVal;
+            return strSBuilder.ToString();
         }
         #endregion
     }
