@@ -37,15 +37,15 @@ namespace BELMEVEL.Reports.Collection.CostBreakUpOfLedger
 
                             {
 
-                                System.IO.MemoryStream stream1 = new System.IO.MemoryStream();
+                                System.IO.MemoryStream itemStream = new System.IO.MemoryStream();
 
                                 // A serializer is created for each row's runtime type because the
                                 // items are held as IRow.
-                                XmlSerializer serializer1 = new XmlSerializer(item.GetType());
+                                XmlSerializer itemSerializer = new XmlSerializer(item.GetType());
 
-                                serializer1.Serialize(stream1, item);
+                                itemSerializer.Serialize(itemStream, item);
 
-                                byte[] itemarr = stream1.ToArray();
+                                byte[] itemarr = itemStream.ToArray();
 
                                 s.Append(Utility.Data.Text(itemarr));
 

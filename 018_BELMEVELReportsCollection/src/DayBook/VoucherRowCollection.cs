@@ -33,15 +33,15 @@ namespace BELMEVEL.Reports.Collection.DayBook
 
                             {
 
-                                System.IO.MemoryStream stream1 = new System.IO.MemoryStream();
+                                System.IO.MemoryStream itemStream = new System.IO.MemoryStream();
 
                                 // The element type is IVoucherRow, so the serializer is built from
                                 // each item's concrete type.
-                                XmlSerializer serializer1 = new XmlSerializer(item.GetType());
+                                XmlSerializer itemSerializer = new XmlSerializer(item.GetType());
 
-                                serializer1.Serialize(stream1, item);
+                                itemSerializer.Serialize(itemStream, item);
 
-                                byte[] itemarr = stream1.ToArray();
+                                byte[] itemarr = itemStream.ToArray();
 
                                 s.Append(Utility.Data.Text(itemarr));
 

@@ -34,15 +34,15 @@ namespace BELMEVEL.Reports.Collection.Depreciation
 
                             {
 
-                                System.IO.MemoryStream stream1 = new System.IO.MemoryStream();
+                                System.IO.MemoryStream itemStream = new System.IO.MemoryStream();
 
                                 // Rows are typed as an interface, so each one is serialized with a
                                 // serializer for its actual type.
-                                XmlSerializer serializer1 = new XmlSerializer(item.GetType());
+                                XmlSerializer itemSerializer = new XmlSerializer(item.GetType());
 
-                                serializer1.Serialize(stream1, item);
+                                itemSerializer.Serialize(itemStream, item);
 
-                                byte[] itemarr = stream1.ToArray();
+                                byte[] itemarr = itemStream.ToArray();
 
                                 s.Append(Utility.Data.Text(itemarr));
 

@@ -49,15 +49,15 @@ namespace BELMEVEL.Reports.Collection.ItemComparison
                                 delegate(IRow item)
 
                                 {
-                                    System.IO.MemoryStream stream1 = new System.IO.MemoryStream();
+                                    System.IO.MemoryStream itemStream = new System.IO.MemoryStream();
 
                                     // The serializer is built from each row's runtime type because
                                     // the items are typed as IRow.
-                                    XmlSerializer serializer1 = new XmlSerializer(item.GetType());
+                                    XmlSerializer itemSerializer = new XmlSerializer(item.GetType());
 
-                                    serializer1.Serialize(stream1, item);
+                                    itemSerializer.Serialize(itemStream, item);
 
-                                    byte[] itemarr = stream1.ToArray();
+                                    byte[] itemarr = itemStream.ToArray();
 
                                     s.Append(Utility.Data.Text(itemarr));
 

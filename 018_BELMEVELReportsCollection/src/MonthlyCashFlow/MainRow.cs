@@ -68,17 +68,17 @@ namespace BELMEVEL.Reports.Collection.MonthlyCashFlow
         /// <summary>The balances, the grand total and each period row as XML.</summary>
         public string GetXml()
         {
-            var x = new System.Xml.Linq.XElement("MonthlyCashFlow",
+            var root = new System.Xml.Linq.XElement("MonthlyCashFlow",
                 new System.Xml.Linq.XAttribute("OpCash", OpCash), new System.Xml.Linq.XAttribute("OpBank", OpBank),
                 new System.Xml.Linq.XAttribute("CLCash", CLCash), new System.Xml.Linq.XAttribute("CLBank", CLBank),
                 new System.Xml.Linq.XAttribute("Inflow", GrandTotal._Inflow), new System.Xml.Linq.XAttribute("Outflow", GrandTotal._Outflow),
                 new System.Xml.Linq.XAttribute("Net", GrandTotal._Net));
             foreach (IMonthlyCashFlowRow r in MonthDetails)
-                x.Add(new System.Xml.Linq.XElement("Period",
+                root.Add(new System.Xml.Linq.XElement("Period",
                     new System.Xml.Linq.XAttribute("ColumnID", r.ColumnID ?? ""), new System.Xml.Linq.XAttribute("StartDate", r.StartDate),
                     new System.Xml.Linq.XAttribute("Inflow", r.Inflow), new System.Xml.Linq.XAttribute("Outflow", r.OutFlow),
                     new System.Xml.Linq.XAttribute("CLCash", r.CLCash), new System.Xml.Linq.XAttribute("CLBank", r.CLBank)));
-            return x.ToString();
+            return root.ToString();
         }
 
         /// <summary>

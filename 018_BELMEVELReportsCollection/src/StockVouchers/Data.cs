@@ -186,14 +186,14 @@ namespace BELMEVEL.Reports.Collection.StockVouchers
 		/// </summary>
 		public void Fill()
 		{
-			decimal q = 0, v = 0;
+			decimal closingQty = 0, closingValue = 0;
 			foreach (VoucherRow row in Children)
 			{
-				q += row.Qty.In - row.Qty.Out;
-				v += row.Value.In - row.Value.Out;
-				row.Qty.Closing = q;
-				row.Value.Closing = v;
-				row.Rate.Closing = q != 0 ? Math.Abs(v / q) : 0;
+				closingQty += row.Qty.In - row.Qty.Out;
+				closingValue += row.Value.In - row.Value.Out;
+				row.Qty.Closing = closingQty;
+				row.Value.Closing = closingValue;
+				row.Rate.Closing = closingQty != 0 ? Math.Abs(closingValue / closingQty) : 0;
 			}
 		}
 

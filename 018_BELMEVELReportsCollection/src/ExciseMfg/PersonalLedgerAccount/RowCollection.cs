@@ -32,15 +32,15 @@ namespace BELMEVEL.Reports.Collection.ExciseMfg.PersonalLedgerAccount
 
                             {
 
-                                System.IO.MemoryStream stream1 = new System.IO.MemoryStream();
+                                System.IO.MemoryStream itemStream = new System.IO.MemoryStream();
 
                                 // Each row is serialized with a serializer for its own runtime
                                 // type.
-                                XmlSerializer serializer1 = new XmlSerializer(item.GetType());
+                                XmlSerializer itemSerializer = new XmlSerializer(item.GetType());
 
-                                serializer1.Serialize(stream1, item);
+                                itemSerializer.Serialize(itemStream, item);
 
-                                byte[] itemarr = stream1.ToArray();
+                                byte[] itemarr = itemStream.ToArray();
 
                                 s.Append(Utility.Data.Text(itemarr));
 

@@ -263,15 +263,15 @@ namespace BELMEVEL.Reports.Collection.ExciseMfg.RG23CPARTII
 
                                 {
 
-                                    System.IO.MemoryStream stream1 = new System.IO.MemoryStream();
+                                    System.IO.MemoryStream itemStream = new System.IO.MemoryStream();
 
                                     // The serializer is built from each row's runtime type, so a
                                     // subclass of Row keeps its extra fields.
-                                    XmlSerializer serializer1 = new XmlSerializer(item.GetType());
+                                    XmlSerializer itemSerializer = new XmlSerializer(item.GetType());
 
-                                    serializer1.Serialize(stream1, item);
+                                    itemSerializer.Serialize(itemStream, item);
 
-                                    byte[] itemarr = stream1.ToArray();
+                                    byte[] itemarr = itemStream.ToArray();
 
                                     s.Append(Utility.Data.Text(itemarr));
 
