@@ -19,7 +19,7 @@ namespace BalloonCS
     {
         private System.Collections.Hashtable tools;
         private System.Timers.Timer timer1;
-        private BalloonHelp rt;
+        private BalloonHelp shownBalloon;
         private Control activeControl;
 
         public BalloonTip() : base()
@@ -121,15 +121,15 @@ namespace BalloonCS
         /// <param name="control">The control.</param>
         public void ShowTip(Control control)
         {
-            // The balloon is kept in rt so HideTip can hide it. activeControl changes only when a
+            // The balloon is kept in shownBalloon so HideTip can hide it. activeControl changes only when a
             // tip is actually shown.
             if ((control.Dock == DockStyle.None))
             {
-                rt = (BalloonHelp)tools[control];
-                rt.AlwaysOnTop = true;
-                rt.UseBasicPlacement = true;
-                rt.ShowTipForm();
-                rt.DrawPointerToControl(control, true);
+                shownBalloon = (BalloonHelp)tools[control];
+                shownBalloon.AlwaysOnTop = true;
+                shownBalloon.UseBasicPlacement = true;
+                shownBalloon.ShowTipForm();
+                shownBalloon.DrawPointerToControl(control, true);
                 activeControl = control;
             }
         }
@@ -139,9 +139,9 @@ namespace BalloonCS
         /// </summary>
         public void HideTip()
         {
-            if (rt != null)
+            if (shownBalloon != null)
             {
-                rt.Hide();
+                shownBalloon.Hide();
             }
         }
 

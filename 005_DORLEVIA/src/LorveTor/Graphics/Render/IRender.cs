@@ -176,7 +176,7 @@ namespace LorveTor.Graphics.Render
 
         private System.Collections.Specialized.StringDictionary HTMLHexCharCol;
         private Collection TextRenderCol;
-        private LorveTor.HTML.HTMLFormat tf;
+        private LorveTor.HTML.HTMLFormat htmlFormat;
 
         /// <summary>
         /// The entity table must be loaded before parsing, because CleanHTML decodes named entities
@@ -216,40 +216,40 @@ namespace LorveTor.Graphics.Render
 
         private void ConvertHMTLCharacterEntity(StringBuilder sb)
         {
-            // i holds the length on entry and is used below as a stop condition for the
+            // lengthOnEntry is used below as a stop condition for the
             // named-entity loop.
-            string temp = sb.ToString();
-            int i = temp.Length;
-            while (temp.IndexOf("&#") + 1 > 0)
+            string text = sb.ToString();
+            int lengthOnEntry = text.Length;
+            while (text.IndexOf("&#") + 1 > 0)
             {
-                int t1 = temp.IndexOf("&#");
+                int entityStart = text.IndexOf("&#");
                 // The entity runs from "&#" to the next ";". After "&#" and ";" are removed, the
                 // rest must parse as a decimal int, so "&#169;" and "&#00169;" yield character
                 // code 169. An entity with no ";" after it, or a non-number, throws.
-                string HexCode = temp.Substring(t1, temp.IndexOf(";", t1) - t1 + 1);
-                string charCode = HexCode.Replace("&#", "");
+                string numericEntity = text.Substring(entityStart, text.IndexOf(";", entityStart) - entityStart + 1);
+                string charCode = numericEntity.Replace("&#", "");
                 charCode = charCode.Replace(";", "");
                 string chr = ((char)int.Parse(charCode)).ToString();
                 // Replace changes every identical occurrence at once, so repeated entities cost
                 // one pass.
-                temp = temp.Replace(HexCode, chr);
-                sb.Clear().Append(temp);
+                text = text.Replace(numericEntity, chr);
+                sb.Clear().Append(text);
             }
             // The loop stops when an '&' has no later ';', or when the text length equals the
             // length on entry.
-            while (temp.IndexOf("&") + 1 > 0)
+            while (text.IndexOf("&") + 1 > 0)
             {
-                int GetHTMLStart = temp.IndexOf("&");
-                int GetHTMLEnd = temp.IndexOf(";", GetHTMLStart);
-                if (GetHTMLEnd < 0)
+                int namedStart = text.IndexOf("&");
+                int namedEnd = text.IndexOf(";", namedStart);
+                if (namedEnd < 0)
                 {
                     break;
                 }
-                string T = temp.Substring(GetHTMLStart, GetHTMLEnd - GetHTMLStart + 1);
-                temp = temp.Replace(T, ConvertHTMLEntityToString(T));
-                sb.Clear().Append(temp);
+                string namedEntity = text.Substring(namedStart, namedEnd - namedStart + 1);
+                text = text.Replace(namedEntity, ConvertHTMLEntityToString(namedEntity));
+                sb.Clear().Append(text);
 
-                if (i == temp.Length)
+                if (lengthOnEntry == text.Length)
                 {
                     break;
                 }
@@ -276,7 +276,7 @@ namespace LorveTor.Graphics.Render
             {
                 string font = textItem.fontfamily;
                 int fontSize = textItem.fontsize + TitleFontSize;
-                StringFormat stringFormat = HTMLFormat.GetStringFormatFromAlign(tf.Align);
+                StringFormat stringFormat = HTMLFormat.GetStringFormatFromAlign(htmlFormat.Align);
                 // Items are drawn only when they are not titles, when there are at least two
                 // items, and when the text is longer than three characters.
                 if (!textItem.IsTitle && TextRenderCol.Count > 1 && textItem.txt.Length > 3)
@@ -350,7 +350,7 @@ namespace LorveTor.Graphics.Render
                     }
                     // Render Background Graphics
 
-                    if (!(textItem.BackColor == tf.BackColor))
+                    if (!(textItem.BackColor == htmlFormat.BackColor))
                     {
                         g.FillPath(new SolidBrush(textItem.BackColor), gp);
                     }
@@ -376,7 +376,7 @@ namespace LorveTor.Graphics.Render
         {
             // The available width is xMaxWidth less the left offset and the right margin. For
             // example, 300 - 10 - 5 = 285.
-            return HTMLConvert.HowManyCharacter(g, tf.xMaxWidth - tf.X - tf.RightMargin, _htmlText);
+            return HTMLConvert.HowManyCharacter(g, htmlFormat.xMaxWidth - htmlFormat.X - htmlFormat.RightMargin, _htmlText);
         }
 
         /// <summary>
@@ -533,7 +533,7 @@ namespace LorveTor.Graphics.Render
             // TextRenderCol is the collection that DrawTextToCanvas iterates. It is created fresh
             // on each parse and handed to the reader.
             TextRenderCol = new Collection();
-            tf = HTMLConvert.ToHTMLFormat(new TextFormattedReader(TextRenderCol, sb.ToString()), 201);
+            htmlFormat = HTMLConvert.ToHTMLFormat(new TextFormattedReader(TextRenderCol, sb.ToString()), 201);
         }
 
         /// <summary>
@@ -548,14 +548,14 @@ namespace LorveTor.Graphics.Render
             {
                 bool RenderText = false;
                 Rectangle colonParenRec = new Rectangle();
-                colonParenRec = DrawTextToCanvas(g, TitleWidth - (tf.X + tf.RightMargin), RenderText, TitleFontSize, 0);
+                colonParenRec = DrawTextToCanvas(g, TitleWidth - (htmlFormat.X + htmlFormat.RightMargin), RenderText, TitleFontSize, 0);
 
                 // When both fill colours are default, a solid fill in the document back colour is
                 // used. Otherwise a gradient is used. A Width of 1 or less gives an empty gradient
                 // rectangle, which LinearGradientBrush rejects, and the catch ends rendering.
                 if (FillColor1 == default && FillColor2 == default)
                 {
-                    g.FillRectangle(new SolidBrush(tf.BackColor), 0, 0, Width, colonParenRec.Height + 5);
+                    g.FillRectangle(new SolidBrush(htmlFormat.BackColor), 0, 0, Width, colonParenRec.Height + 5);
                 }
                 else
                 {
@@ -568,7 +568,7 @@ namespace LorveTor.Graphics.Render
                 g.DrawRectangle(new Pen(Color.FromArgb(204, 241, 243, 250)), 4, 4, colonParenRec.Width - 4, colonParenRec.Height - 5);
 
                 RenderText = true;
-                colonParenRec = DrawTextToCanvas(g, TitleWidth - (tf.X + tf.RightMargin), RenderText, TitleFontSize, TitleWidth);
+                colonParenRec = DrawTextToCanvas(g, TitleWidth - (htmlFormat.X + htmlFormat.RightMargin), RenderText, TitleFontSize, TitleWidth);
             }
             catch (Exception ex)
             {
