@@ -212,8 +212,8 @@ namespace BELMEVEL.UI
                 {
                     return text;
                 }
-                string s = this.m_displayMembers[line];
-                if ((s == null) || (s.Length <= 0))
+                string memberName = this.m_displayMembers[line];
+                if ((memberName == null) || (memberName.Length <= 0))
                 {
                     return text;
                 }
@@ -221,7 +221,7 @@ namespace BELMEVEL.UI
                 {
                     Type type = o.GetType();
                     BindingFlags bindingAttr = BindingFlags.Default | BindingFlags.IgnoreCase | BindingFlags.Instance | BindingFlags.Public;
-                    PropertyInfo property = type.GetProperty(s, bindingAttr);
+                    PropertyInfo property = type.GetProperty(memberName, bindingAttr);
                     if (property != null)
                     {
                         object propertyValue = property.GetValue(o, null);
@@ -231,7 +231,7 @@ namespace BELMEVEL.UI
                         }
                         return text;
                     }
-                    FieldInfo field = type.GetField(s, bindingAttr);
+                    FieldInfo field = type.GetField(memberName, bindingAttr);
                     if (field != null)
                     {
                         object fieldValue = field.GetValue(o);
@@ -904,16 +904,16 @@ namespace BELMEVEL.UI
                     {
                         bounds = new Rectangle(0, 0, base.Width - 1, this.m_dropDown.ItemHeight - 1);
                     }
-                    Rectangle r = this.RectangleToScreen(bounds);
+                    Rectangle listBounds = this.RectangleToScreen(bounds);
                     Size size = TextRenderer.MeasureText("Some String", this.Font);
                     int linesHeight = (((size.Height - 1) + this.Margin.Top) + this.Margin.Bottom + SystemInformation.BorderSize.Height) * this.m_numDisplayLines;
                     // Example: with ItemHeight 30 and 3 items, the first term is 89. The second
                     // term is linesHeight * 3 + 4, and the larger one is used.
-                    r.Height = Math.Max(((this.m_dropDown.ItemHeight * this.m_maxDropDownItems) + 0) - 1, (linesHeight * this.m_maxDropDownItems) + 4);
+                    listBounds.Height = Math.Max(((this.m_dropDown.ItemHeight * this.m_maxDropDownItems) + 0) - 1, (linesHeight * this.m_maxDropDownItems) + 4);
                     // One border width is added only when drop shadows are off.
-                    r.Width += SystemInformation.IsDropShadowEnabled ? 0 : SystemInformation.BorderSize.Width;
-                    Rectangle b = new Rectangle(new Point(0x2710, 0x2710), new Size(1, 1));
-                    Rectangle a = Screen.FromControl(this).WorkingArea;
+                    listBounds.Width += SystemInformation.IsDropShadowEnabled ? 0 : SystemInformation.BorderSize.Width;
+                    Rectangle bestBounds = new Rectangle(new Point(0x2710, 0x2710), new Size(1, 1));
+                    Rectangle workingArea = Screen.FromControl(this).WorkingArea;
                     int bestScreen = -1;
                     // Among the non-primary screens whose working area meets the list rectangle,
                     // the one covering it with the most height wins. The first candidate is
@@ -923,30 +923,30 @@ namespace BELMEVEL.UI
                     {
                         if (!Screen.AllScreens[i].Primary)
                         {
-                            a = Screen.AllScreens[i].WorkingArea;
-                            if (a.IntersectsWith(r))
+                            workingArea = Screen.AllScreens[i].WorkingArea;
+                            if (workingArea.IntersectsWith(listBounds))
                             {
-                                Rectangle listPart = Rectangle.Intersect(a, r);
-                                Rectangle bestPart = Rectangle.Intersect(a, b);
+                                Rectangle listPart = Rectangle.Intersect(workingArea, listBounds);
+                                Rectangle bestPart = Rectangle.Intersect(workingArea, bestBounds);
                                 if (listPart.Height > bestPart.Height)
                                 {
                                     bestScreen = i;
-                                    b = r;
+                                    bestBounds = listBounds;
                                 }
                             }
                         }
                     }
                     if (bestScreen == -1)
                     {
-                        a = Screen.FromControl(this).WorkingArea;
+                        workingArea = Screen.FromControl(this).WorkingArea;
                     }
                     else
                     {
-                        a = Screen.AllScreens[bestScreen].WorkingArea;
+                        workingArea = Screen.AllScreens[bestScreen].WorkingArea;
                     }
                     // When the list would pass the bottom of the chosen working area, it is docked
                     // to the bottom so it grows upwards.
-                    this.m_openUpwards = r.Bottom > a.Bottom;
+                    this.m_openUpwards = listBounds.Bottom > workingArea.Bottom;
                     if (this.m_openUpwards)
                     {
                         this.m_dropDown.Dock = DockStyle.Bottom;
