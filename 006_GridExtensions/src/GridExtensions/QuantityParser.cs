@@ -90,7 +90,7 @@ namespace GridExtensions
 
 		bool ConvertQuantity()
 		{	
-			DataRow dr1 = null, dr2 = null;
+			DataRow conversionRow = null, firstUnitRow = null;
 
 			decimal iUnconvertedQty,iConvertedQty;
 			decimal iBaseQty, iFormattedQty;
@@ -112,29 +112,29 @@ namespace GridExtensions
 			{
 				if (!IsUnitValid (unit2, ref drs2))
 					return false;
-				// With a second unit, dr1 comes from the second unit's rows and dr2 from the
+				// With a second unit, conversionRow comes from the second unit's rows and firstUnitRow from the
 				// first. Both arrays are non-empty once IsUnitValid has passed.
 				symbol = drs2[0][2].ToString();
 	
 				if (drs1.Length > 0)
-					dr2 = drs1[0];
+					firstUnitRow = drs1[0];
 	
 				if (drs2.Length > 0)
-					dr1 = drs2[0];
+					conversionRow = drs2[0];
 
                 if (drs2.Length == 0)
                     drs2 = null;
 			}
 			else
 			{
-				dr1 = drs1[0];	
+				conversionRow = drs1[0];	
 			}			
 
 			iUnconvertedQty		= quantity;
-			symbol				= dr1[2].ToString();
+			symbol				= conversionRow[2].ToString();
 			// The rate in column 1 is rounded to 5 places before multiplying, e.g. 10 × 12.000004
 			// gives 10 × 12.00000 = 120.
-			iBaseQty			= iUnconvertedQty * decimal.Round(Convert.ToDecimal (dr1[1], CultureInfo.CurrentCulture), 5);
+			iBaseQty			= iUnconvertedQty * decimal.Round(Convert.ToDecimal (conversionRow[1], CultureInfo.CurrentCulture), 5);
 			baseQuantity		= iBaseQty;
 
 			if (unit2.Length > 0)
