@@ -29,7 +29,7 @@ namespace GridExtensions
 
 		string buffer;
 		int TotalPageWidth;
-		StringBuilder s;
+		StringBuilder rowText;
         StringBuilder sbText;
         StringBuilder sbBorder;
 
@@ -109,19 +109,19 @@ namespace GridExtensions
             {
                 if (row > 0 && grd.Rows[row].Hidden)
                     continue;
-                s = new StringBuilder();
+                rowText = new StringBuilder();
                 for (i = 0; i < cols.Count; i++)
                 {
                     if (i > 0)
-                        s.Append(Border.Vert != '\0' ? Border.Vert : ' ');
+                        rowText.Append(Border.Vert != '\0' ? Border.Vert : ' ');
                     style = grd[row, cols[i]];
-                    s.Append(HorizontalAlignText(style, (int)widths[i]));
+                    rowText.Append(HorizontalAlignText(style, (int)widths[i]));
                 }
-                buffer = s.ToString().TrimEnd();
-                TotalPageWidth = System.Math.Max(TotalPageWidth, s.Length);
+                buffer = rowText.ToString().TrimEnd();
+                TotalPageWidth = System.Math.Max(TotalPageWidth, rowText.Length);
                 sbText.AppendLine(buffer);
                 if (row == 0 && Border.Horz != '\0')
-                    sbText.AppendLine(new string(Border.Horz, s.Length));
+                    sbText.AppendLine(new string(Border.Horz, rowText.Length));
             }
             return sbText.ToString();
 		}
