@@ -271,7 +271,7 @@ namespace LorveTor.Graphics.Render
 
         private Rectangle DrawTextToCanvas(System.Drawing.Graphics g, int MaxWidth, bool RenderText, int TitleFontSize, int Titlewidth)
         {
-            Rectangle hr = new Rectangle(10, 10, 0, 0);
+            Rectangle textBounds = new Rectangle(10, 10, 0, 0);
             foreach (HTMLText textItem in TextRenderCol)
             {
                 string font = textItem.fontfamily;
@@ -283,7 +283,7 @@ namespace LorveTor.Graphics.Render
                 {
                     GraphicsPath gp = new GraphicsPath();
                     string txt = textItem.txt + Strings.Space(1);
-                    gp.AddString(txt, new FontFamily(font), 0, fontSize, HTMLFormat.PointToPixel(hr, default(RectangleF), true), stringFormat);
+                    gp.AddString(txt, new FontFamily(font), 0, fontSize, HTMLFormat.PointToPixel(textBounds, default(RectangleF), true), stringFormat);
                     gp.FillMode = System.Drawing.Drawing2D.FillMode.Winding;
 
                     // Render Underline
@@ -362,12 +362,12 @@ namespace LorveTor.Graphics.Render
                 }
             }
 
-            if (hr.Width > 0)
+            if (textBounds.Width > 0)
             {
-                hr.Width = hr.Width + 5;
+                textBounds.Width = textBounds.Width + 5;
             }
 
-            return hr;
+            return textBounds;
         }
 
 
@@ -547,28 +547,28 @@ namespace LorveTor.Graphics.Render
             try
             {
                 bool RenderText = false;
-                Rectangle colonParenRec = new Rectangle();
-                colonParenRec = DrawTextToCanvas(g, TitleWidth - (htmlFormat.X + htmlFormat.RightMargin), RenderText, TitleFontSize, 0);
+                Rectangle textBounds = new Rectangle();
+                textBounds = DrawTextToCanvas(g, TitleWidth - (htmlFormat.X + htmlFormat.RightMargin), RenderText, TitleFontSize, 0);
 
                 // When both fill colours are default, a solid fill in the document back colour is
                 // used. Otherwise a gradient is used. A Width of 1 or less gives an empty gradient
                 // rectangle, which LinearGradientBrush rejects, and the catch ends rendering.
                 if (FillColor1 == default && FillColor2 == default)
                 {
-                    g.FillRectangle(new SolidBrush(htmlFormat.BackColor), 0, 0, Width, colonParenRec.Height + 5);
+                    g.FillRectangle(new SolidBrush(htmlFormat.BackColor), 0, 0, Width, textBounds.Height + 5);
                 }
                 else
                 {
-                    Rectangle rec = new Rectangle(0, 0, Width - 1, colonParenRec.Height + 5);
+                    Rectangle rec = new Rectangle(0, 0, Width - 1, textBounds.Height + 5);
                     g.FillRectangle(new LinearGradientBrush(rec, FillColor1, FillColor2, Gradient), rec);
                 }
                 // Draw border
-                g.DrawRectangle(new Pen(Color.FromArgb(255, 152, 181, 226)), 0, 0, Width - 1, colonParenRec.Height + 5);
+                g.DrawRectangle(new Pen(Color.FromArgb(255, 152, 181, 226)), 0, 0, Width - 1, textBounds.Height + 5);
                 // Draw inner border
-                g.DrawRectangle(new Pen(Color.FromArgb(204, 241, 243, 250)), 4, 4, colonParenRec.Width - 4, colonParenRec.Height - 5);
+                g.DrawRectangle(new Pen(Color.FromArgb(204, 241, 243, 250)), 4, 4, textBounds.Width - 4, textBounds.Height - 5);
 
                 RenderText = true;
-                colonParenRec = DrawTextToCanvas(g, TitleWidth - (htmlFormat.X + htmlFormat.RightMargin), RenderText, TitleFontSize, TitleWidth);
+                textBounds = DrawTextToCanvas(g, TitleWidth - (htmlFormat.X + htmlFormat.RightMargin), RenderText, TitleFontSize, TitleWidth);
             }
             catch (Exception ex)
             {
