@@ -43,12 +43,12 @@ namespace BELMEVEL.Reports.Collection.GhanaVATAnalysis
         /// </summary>
         public int CompareTo(object obj)
         {
-            Row row1 = (Row)obj;
-            if (this.VoucherDate < row1.VoucherDate)
+            Row other = (Row)obj;
+            if (this.VoucherDate < other.VoucherDate)
             {
                 return -1;
             }
-            else if (this.VoucherDate > row1.VoucherDate)
+            else if (this.VoucherDate > other.VoucherDate)
             {
                 return 1;
             }

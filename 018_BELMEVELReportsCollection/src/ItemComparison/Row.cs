@@ -84,12 +84,12 @@ namespace BELMEVEL.Reports.Collection.ItemComparison
         /// </summary>
         public int CompareTo(object obj)
         {
-            Row q1 = (Row)obj;
-            if (this.mQuantity > q1.Quantity)
+            Row other = (Row)obj;
+            if (this.mQuantity > other.Quantity)
             {
                 return -1;
             }
-            else if (this.mQuantity < q1.Quantity)
+            else if (this.mQuantity < other.Quantity)
             {
                 return 1;
             }
