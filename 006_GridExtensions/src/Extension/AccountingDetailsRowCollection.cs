@@ -102,14 +102,14 @@ namespace Extension
         public class AccountingDetailsRowCollectionEnumerator : IEnumerator
         {
             IEnumerator _enumerator;
-            IEnumerable _temp;
+            IEnumerable _collection;
             
             public AccountingDetailsRowCollectionEnumerator(AccountingDetailsRowCollection mappings)
             {
                 // The cast to IEnumerable calls the base enumerator rather than the hiding method
                 // above, so this constructor does not call itself.
-                this._temp = ((IEnumerable) (mappings));
-                this._enumerator = _temp.GetEnumerator();
+                this._collection = ((IEnumerable) (mappings));
+                this._enumerator = _collection.GetEnumerator();
             }
             
             public AccountingDetailsRow Current
