@@ -176,7 +176,7 @@ Public Class GroupControl
     Private mFocus As Boolean
     Private mHover As Boolean
 
-    Friend iSelectIndex As Row
+    Friend mSelectedRow As Row
 
 
     Private Sub GroupControl_Scroll(ByVal sender As Object, ByVal e As ScrollEventArgs)
@@ -253,11 +253,11 @@ Public Class GroupControl
     ''' empty groups. Returns Nothing when rg is last or not in col.
     ''' </summary>
     Private Function GetNextRow(ByVal col As RowGroupCollection, ByVal rg As RowGroup) As Row
-        Dim b As Boolean = False
+        Dim passedGroup As Boolean = False
         For Each rg0 As RowGroup In col
             If rg Is rg0 Then
-                b = True
-            ElseIf b Then
+                passedGroup = True
+            ElseIf passedGroup Then
                 If rg0.Visible AndAlso rg0.Rows.Count > 0 Then
                     Return rg0.Rows(0)
                 End If
@@ -290,17 +290,17 @@ Public Class GroupControl
     ''' so the result is Nothing.
     ''' </summary>
     Public Function GetNextSelectableRow(ByVal r1 As Row) As Row
-        Dim b As Boolean = False
+        Dim passedRow As Boolean = False
         Dim r2 As Row
 
         For Each rg As RowGroup In mRowGroups
-            If b Then
+            If passedRow Then
                 If rg.Visible AndAlso rg.Rows.Count > 0 Then
                     Return rg.Rows(0)
                 End If
             Else
                 For Each r As Row In rg.Rows
-                    If b Then
+                    If passedRow Then
                         If r.Visible Then
                             Return r
                         End If
@@ -309,7 +309,7 @@ Public Class GroupControl
                         If r2 IsNot Nothing Then
                             Return r2
                         End If
-                        b = True
+                        passedRow = True
                     End If
                 Next
             End If
@@ -344,8 +344,8 @@ Public Class GroupControl
     ''' or selecting Nothing, raises nothing.
     ''' </summary>
     Public Sub SelectRow(ByVal r As Row)
-        If Not (iSelectIndex Is r) Then
-            iSelectIndex = r
+        If Not (mSelectedRow Is r) Then
+            mSelectedRow = r
             Invalidate()
 
             If r IsNot Nothing AndAlso mRowGroups.Count > 0 Then
@@ -361,12 +361,12 @@ Public Class GroupControl
     ''' </summary>
     Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
         If (keyData And Not Keys.Modifiers) = Keys.Down AndAlso (keyData And Keys.Alt) <> Keys.Alt Then
-            SelectRow(GetNextSelectableRow(iSelectIndex))
+            SelectRow(GetNextSelectableRow(mSelectedRow))
             Return True
         End If
 
         If (keyData And Not Keys.Modifiers) = Keys.Up AndAlso (keyData And Keys.Alt) <> Keys.Alt Then
-            SelectRow(GetPreviousSelectableRow(iSelectIndex))
+            SelectRow(GetPreviousSelectableRow(mSelectedRow))
             Return True
         End If
 
@@ -572,7 +572,7 @@ Public Class RowGreen
         Dim mRow As Row = Me
 
 
-        Dim ml As Integer
+        Dim statisticsWidth As Integer
         Dim graphicsPath As System.Drawing.Drawing2D.GraphicsPath = New System.Drawing.Drawing2D.GraphicsPath
         Dim myGreenBrush As New SolidBrush(Color.FromArgb(64, 128, 78))
 
@@ -583,9 +583,9 @@ Public Class RowGreen
             e.Graphics.DrawPath(silverPen, badgePath)
         End Using
 
-        ml = e.Graphics.MeasureString(Statistics, SystemFonts.DefaultFont).Width
+        statisticsWidth = e.Graphics.MeasureString(Statistics, SystemFonts.DefaultFont).Width
 
-        r = New Rectangle(0, mRow.Top + 5, ml + 15, 8)
+        r = New Rectangle(0, mRow.Top + 5, statisticsWidth + 15, 8)
         r.Width -= 1
         r.Height -= 1
         graphicsPath.AddArc(r.X, r.Y, 7, 7, 180, 90)
@@ -597,7 +597,7 @@ Public Class RowGreen
         e.Graphics.FillPath(myGreenBrush, graphicsPath)
 
 
-        e.Graphics.DrawString(Statistics, Style.FontSystemFontTitle, Brushes.White, ml + 4, Top + 15, Style.gDIstringFormat)
+        e.Graphics.DrawString(Statistics, Style.FontSystemFontTitle, Brushes.White, statisticsWidth + 4, Top + 15, Style.gDIstringFormat)
 
         graphicsPath.Dispose()
         myGreenBrush.Dispose()
@@ -820,14 +820,14 @@ Public Class RowGroupGreen
     ''' caller sets Height. Rows.Add sets their Parent.
     ''' </summary>
     Public Overrides Function AddRow(ByVal text As String, Optional ByVal tag As String = Nothing, Optional ByVal tagObject As Object = Nothing) As Row
-        Dim r As Row = New Row(), rg As Boolean = True
+        Dim r As Row = New Row(), isVisible As Boolean = True
 
         r.Text = text
 
         r.Tag = tag
         r.TagObject = tagObject
 
-        r.mVisible = rg
+        r.mVisible = isVisible
 
         Rows.Add(r)
 
@@ -835,13 +835,13 @@ Public Class RowGroupGreen
     End Function
 
     Public Function AddRowStatistics(ByVal text As String, ByVal statistics As String, Optional ByVal tag As String = Nothing, Optional ByVal tagObject As Object = Nothing) As Row
-        Dim r As RowGreen = New RowGreen(), rg As Boolean = True
+        Dim r As RowGreen = New RowGreen(), isVisible As Boolean = True
 
         r.Statistics = statistics
         r.Text = text
         r.Tag = tag
         r.TagObject = tagObject
-        r.mVisible = rg
+        r.mVisible = isVisible
 
         Rows.Add(r)
 
