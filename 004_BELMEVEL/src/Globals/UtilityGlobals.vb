@@ -264,9 +264,9 @@ Public Module UtilityGlobals
             Dim sv As New Reports.Collection.StockVoucher
             sv.StockItemID = CInt(CheckNullDecimal(row("StockItemID")))
             If Not IsDBNull(row("VoucherDate")) Then sv.VoucherDate = CDate(row("VoucherDate"))
-            sv.ActualQty = CDec(CheckNullDecimal(row("ActualQty")))
-            sv.Rate = CDec(CheckNullDecimal(row("Rate")))
-            sv.Amount = CDec(CheckNullDecimal(row("Amount")))
+            sv.ActualQty = CheckNullDecimal(row("ActualQty"))
+            sv.Rate = CheckNullDecimal(row("Rate"))
+            sv.Amount = CheckNullDecimal(row("Amount"))
             sv.TrackingNumber = CheckNullString(row("TrackingNumber"))
             result.Add(sv)
         Next
