@@ -204,7 +204,7 @@ Public Class GroupControl
     End Sub
 
     Private Sub MyList_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs)
-        Dim origin As Point = New Point(CInt(e.X), CInt(e.Y + VerticalScrollBar.Value))
+        Dim origin As Point = New Point(e.X, e.Y + VerticalScrollBar.Value)
         Dim pt As Point = origin
 
         Dim r As Row = Me.GetRowFromPoint(pt)
@@ -382,7 +382,7 @@ Public Class GroupControl
     ''' Releasing the mouse over empty space selects Nothing, which clears the selection.
     ''' </summary>
     Private Sub GroupControl_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        Dim origin As Point = New Point(CInt(e.X), CInt(e.Y + VerticalScrollBar.Value))
+        Dim origin As Point = New Point(e.X, e.Y + VerticalScrollBar.Value)
         Dim pt As Point = origin
 
         Dim r As Row = Me.GetRowFromPoint(pt)

@@ -619,7 +619,7 @@ Partial Public Class MDIMain
 
 #Region "Contextual Help"
     Friend Sub FeaturesChanged()
-        If CInt(mPreStatus Xor mPstStatus) = 0 Then Exit Sub 'Feature status same
+        If (mPreStatus Xor mPstStatus) = 0 Then Exit Sub 'Feature status same
         Call ConstructAndMergeMenus()
         Call LoadHelpWindow()
     End Sub
@@ -719,7 +719,7 @@ eh:
         If Not IsDisposed Then StartUpWizard.NextScreen = Nothing
     End Sub
     Private Sub mnuClose_Click(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiClose.ItemClick
-        If Not Me.ActiveMdiChild Is Nothing Then CType(Me.ActiveMdiChild, Form).Close()
+        If Not Me.ActiveMdiChild Is Nothing Then Me.ActiveMdiChild.Close()
 
     End Sub
 #End Region
