@@ -63,11 +63,9 @@ Friend Class DlgBackup
     Private Function hasCurrentUserAdminRights() As Boolean
         Dim wi As System.Security.Principal.WindowsIdentity = System.Security.Principal.WindowsIdentity.GetCurrent()
         Dim wp As New System.Security.Principal.WindowsPrincipal(wi)
-        Dim admin As Boolean
 
         Try
-            admin = wp.IsInRole(System.Security.Principal.WindowsBuiltInRole.Administrator)
-            Return admin
+            Return wp.IsInRole(System.Security.Principal.WindowsBuiltInRole.Administrator)
         Catch
             ' Nothing converts to False here, so a failing role check treats the user as a
             ' non-administrator.
