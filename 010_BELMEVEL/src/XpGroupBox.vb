@@ -193,17 +193,17 @@ Public Class GroupControl
         Invalidate()
     End Sub
 
-    Private Sub ItemRow_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub GroupControl_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
         mHover = True
 
     End Sub
 
-    Private Sub ItemRow_MouseLeave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub GroupControl_MouseLeave(ByVal sender As Object, ByVal e As EventArgs)
         mHover = False
 
     End Sub
 
-    Private Sub MyList_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub GroupControl_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs)
         Dim origin As Point = New Point(e.X, e.Y + VerticalScrollBar.Value)
         Dim pt As Point = origin
 
