@@ -87,7 +87,7 @@ Public Class BaseScreen
 
 #Region " evHandlers "
 
-    Private Sub BaseReport_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BaseScreen_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     End Sub
 
 

@@ -70,11 +70,11 @@ Public Class BaseScreen2
 
 #Region " evHandlers "
 
-    Private Sub BaseReport_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BaseScreen2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     End Sub
 
 
-    Private Sub BaseScreen_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub BaseScreen2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' The form gets KeyDown only when KeyPreview is on or no child has focus.
         If e.KeyCode = Keys.Escape Then
             Me.Close()
@@ -94,7 +94,7 @@ Public Class BaseScreen2
     End Sub
 
 
-    Private Sub BaseScreen_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub BaseScreen2_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         ' Uses the outer form width, borders included, not the client width.
         Me.ButtonTitle.Width = Me.Width
         ' Keeps the close button 2px in from the outer right edge; with Width 400 and a 30px
