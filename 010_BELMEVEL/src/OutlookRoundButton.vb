@@ -36,19 +36,19 @@ Public Class OutlookRoundButton
 #End Region
 
 #Region "Private Event Handlers"
-    Private Sub OutlookButton_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub OutlookRoundButton_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
     End Sub
 
-    Private Sub OutlookButton_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OutlookRoundButton_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub OutlookButton_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OutlookRoundButton_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub OutlookButton_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub OutlookRoundButton_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
     End Sub
 
-    Private Sub OutlookButton_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub OutlookRoundButton_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
     End Sub
 #End Region
 #Region "Look settings"

@@ -639,7 +639,7 @@ Partial Public Class MDIMain
 
 #Region "Code for Main Window Paint while cluttered on it"
 
-    Private Sub MainForm_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
+    Private Sub MDIMain_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         On Error GoTo eh
 
         If DisplayMember.GetHashCode = GetMasterUpdate Then Exit Sub
