@@ -43,7 +43,7 @@ Public Class frmChartsGallery
     ''' Adds the layout entries numbered 1 to 11. These numbers must match the cases in
     ''' ChartLayouts_GalleryItemClick.
     ''' </summary>
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmChartsGallery_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim i As Integer
         For i = 1 To 11
             AddChartLayoutsGallery("Layout " & i, i)
