@@ -179,9 +179,9 @@ Public Class Engine
             ' mGroupBy(1) needs at least two GroupBy fields, or it throws
             ' ArgumentOutOfRangeException.
             rf = New RecordFilter(mGroupBy(1), FilterOperator.Equal, fld)
-            Dim res As Boolean = ApplyFilter(fld, rf)
+            Dim matches As Boolean = ApplyFilter(fld, rf)
             ' If the record matches the filter create a new group row
-            If res Then
+            If matches Then
                 ' g is only assigned and used under the same condition, so each matching row
                 ' gets its own new group.
                 g = New GroupRow(Me, row.Row.Item(0).ToString)
@@ -191,7 +191,7 @@ Public Class Engine
             End If
 
             ' Add the record to the group row RecordRowCollection
-            If res Then
+            If matches Then
                 g.RecordRowCollection.Add(fRecords.GetValue(row))
             End If
         Next
@@ -262,7 +262,7 @@ Public Class Engine
         Dim mFilteredRecords As New ArrayList
         Dim rows As IEnumerable
         Dim fRecords As IProperty
-        Dim res As Boolean
+        Dim passesFilters As Boolean
 
         ' Filters test the DataRowView, but what IProperty.GetValue returns for that row is
         ' what gets stored.
@@ -273,17 +273,17 @@ Public Class Engine
         ' Every item must be a DataRowView. The typed loop variable throws
         ' InvalidCastException on anything else.
         For Each r In rows
-            res = True
+            passesFilters = True
             ' Filters are ANDed, and the first failing one ends the check. An empty filter
             ' list lets every record through. RecordFilters must not be Nothing.
             For Each criteria In mRecordFilters
                 ' Delegate the filter logic to the ApplyFilter method
                 If Not ApplyFilter(r, criteria) Then
-                    res = False
+                    passesFilters = False
                     Exit For
                 End If
             Next
-            If res = True Then
+            If passesFilters = True Then
                 mFilteredRecords.Add(fRecords.GetValue(r))
             End If
         Next
@@ -305,16 +305,16 @@ Public Class Engine
             ' A database null comes back as DBNull.Value, not Nothing. It therefore reaches
             ' the type check below and throws unless CompareValue is DBNull as well.
             Dim obj As Object = GetValue(recordFilter.FieldName, record)
-            Dim btype, [ctype] As Type
+            Dim valueType, compareType As Type
 
             If Not obj Is Nothing Then
                 ' Get the basetype of the values under comparison and convert
                 ' the value in the externalized column to an internal value when
                 ' internal and external values are not the same
-                btype = obj.GetType
+                valueType = obj.GetType
                 ' Types must match exactly. For example, an Integer field holding 5 compared
                 ' with 5L or 5D throws NotSupportedException even though the values are equal.
-                [ctype] = recordFilter.CompareValue.GetType
+                compareType = recordFilter.CompareValue.GetType
 
                 ' The field value must implement IComparable, or DirectCast throws
                 ' InvalidCastException.
@@ -323,42 +323,42 @@ Public Class Engine
                         ' Even though IComparable is more flexible (allows input of different
                         ' type values to be compared), we are imposing the restriction that
                         ' user specifies values of the same type
-                        If btype Is [ctype] Then
+                        If valueType Is compareType Then
                             match = (DirectCast(obj, IComparable).CompareTo(recordFilter.CompareValue) = 0)
                         Else
                             Throw New NotSupportedException("Type of the compare value must match type of the value")
                         End If
 
                     Case FilterOperator.NotEqual
-                        If btype Is [ctype] Then
+                        If valueType Is compareType Then
                             match = (DirectCast(obj, IComparable).CompareTo(recordFilter.CompareValue) <> 0)
                         Else
                             Throw New NotSupportedException("Type of the compare value must match type of the value")
                         End If
 
                     Case FilterOperator.LessThan
-                        If btype Is [ctype] Then
+                        If valueType Is compareType Then
                             match = (DirectCast(obj, IComparable).CompareTo(recordFilter.CompareValue) < 0)
                         Else
                             Throw New NotSupportedException("Type of the compare value must match type of the value")
                         End If
 
                     Case FilterOperator.LessThanOrEqual
-                        If btype Is [ctype] Then
+                        If valueType Is compareType Then
                             match = (DirectCast(obj, IComparable).CompareTo(recordFilter.CompareValue) <= 0)
                         Else
                             Throw New NotSupportedException("Type of the compare value must match type of the value")
                         End If
 
                     Case FilterOperator.GreaterThan
-                        If btype Is [ctype] Then
+                        If valueType Is compareType Then
                             match = (DirectCast(obj, IComparable).CompareTo(recordFilter.CompareValue) > 0)
                         Else
                             Throw New NotSupportedException("Type of the compare value must match type of the value")
                         End If
 
                     Case FilterOperator.GreaterThanOrEqual
-                        If btype Is [ctype] Then
+                        If valueType Is compareType Then
                             match = (DirectCast(obj, IComparable).CompareTo(recordFilter.CompareValue) >= 0)
                         Else
                             Throw New NotSupportedException("Type of the compare value must match type of the value")
