@@ -3,7 +3,7 @@ Imports System.IO
 Partial Public Class frmWizard
     Inherits DevExpress.XtraEditors.XtraForm
     Private skinName As String
-    Private ss As SQLServerSettings
+    Private serverSettings As SQLServerSettings
 #Region "Declarations"
     '---------------------------------------------------
 	Public FileName As String
@@ -44,7 +44,7 @@ Partial Public Class frmWizard
         ' Next and Back act only while this file exists.
         Me.FileName = IO.Path.Combine(Globals.WorkingDirectory, "exptop.mdb")
         Globals.ConversionFileName = IO.Path.Combine(Globals.WorkingDirectory, "conversion.mdb")
-        ss = New SQLServerSettings()
+        serverSettings = New SQLServerSettings()
         Skinning(Me)
         Try
             ' If this fails, the error is shown and balloon stays Nothing. Notify and
@@ -60,50 +60,50 @@ Partial Public Class frmWizard
         End
     End Sub
     Private Sub ButtonOfficeXP22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOfficeXP22.Click
-        Dim m As New frmImportFile
+        Dim importDialog As New frmImportFile
         If SQLSettings() = False Then
-            m.ReadOnly = True
-            m.DatabaseFile = Me.txtMaster.Text
+            importDialog.ReadOnly = True
+            importDialog.DatabaseFile = Me.txtMaster.Text
             ' The appended backslash stays in the shared DataBasePath for later callers.
             If Not Strings.Right(DataBasePath, 1) = "\" Then
                 DataBasePath = DataBasePath & "\"
             End If
-            m.FilePath = DataBasePath
-            m.ShowDialog()
+            importDialog.FilePath = DataBasePath
+            importDialog.ShowDialog()
             ' An empty result after the dialog keeps the current text, so cancelling does not
             ' clear the box.
-            If Not m.DatabaseFile = String.Empty Then
-                Me.txtMaster.Text = m.DatabaseFile
+            If Not importDialog.DatabaseFile = String.Empty Then
+                Me.txtMaster.Text = importDialog.DatabaseFile
             End If
         Else
             ' In SQL mode the value goes in and out through the dialog's txtSourceFileName box
             ' instead of DatabaseFile.
-            m.txtSourceFileName.Text = Me.txtMaster.Text
-            m.ShowDialog()
-            If Not m.txtSourceFileName.Text = "" Then
-                Me.txtMaster.Text = m.txtSourceFileName.Text
+            importDialog.txtSourceFileName.Text = Me.txtMaster.Text
+            importDialog.ShowDialog()
+            If Not importDialog.txtSourceFileName.Text = "" Then
+                Me.txtMaster.Text = importDialog.txtSourceFileName.Text
             End If
         End If
     End Sub
     Private Sub ButtonOfficeXP21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOfficeXP21.Click
-        Dim m As New frmImportFile
+        Dim importDialog As New frmImportFile
         If SQLSettings() = False Then
-            m.ReadOnly = True
-            m.DatabaseFile = Me.txtDataFileName.Text
+            importDialog.ReadOnly = True
+            importDialog.DatabaseFile = Me.txtDataFileName.Text
             ' The appended backslash stays in the shared DataBasePath for later callers.
             If Not Strings.Right(DataBasePath, 1) = "\" Then
                 DataBasePath = DataBasePath & "\"
             End If
-            m.FilePath = DataBasePath
-            m.ShowDialog()
-            If Not m.DatabaseFile = String.Empty Then
-                Me.txtDataFileName.Text = m.DatabaseFile
+            importDialog.FilePath = DataBasePath
+            importDialog.ShowDialog()
+            If Not importDialog.DatabaseFile = String.Empty Then
+                Me.txtDataFileName.Text = importDialog.DatabaseFile
             End If
         Else
-            m.txtSourceFileName.Text = Me.txtDataFileName.Text
-            m.ShowDialog()
-            If Not m.txtSourceFileName.Text = "" Then
-                Me.txtDataFileName.Text = m.txtSourceFileName.Text
+            importDialog.txtSourceFileName.Text = Me.txtDataFileName.Text
+            importDialog.ShowDialog()
+            If Not importDialog.txtSourceFileName.Text = "" Then
+                Me.txtDataFileName.Text = importDialog.txtSourceFileName.Text
             End If
         End If
     End Sub
@@ -158,7 +158,7 @@ Partial Public Class frmWizard
     Private Sub cmdNext_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdNext.Click
         ' Next does nothing while the exptop.mdb file is missing.
         If File.Exists(Me.FileName) = True Then
-            Dim ss As SQLServerSettings = New SQLServerSettings()
+            Dim serverSettings As SQLServerSettings = New SQLServerSettings()
             If optExport.Checked = True Then
                 NextStep()
             Else
@@ -244,13 +244,13 @@ Partial Public Class frmWizard
         '---------------------------
         ' Get the source file name.
         '---------------------------
-        Dim tempcn As Object
+        Dim masterDb As Object
 
         ' A failed open stops the export before the backup, so the master is not touched.
         On Error Resume Next
-        tempcn = OpenDatabase(Filename)
+        masterDb = OpenDatabase(Filename)
         If Err.Number <> 0 Then
-            tempcn.Close()
+            masterDb.Close()
             MsgBox("Unable to open the master since an error was raised while accessing it", MsgBoxStyle.Information, "Check master data")
             Err.Clear()
             Exit Sub
@@ -264,19 +264,19 @@ Partial Public Class frmWizard
         If bConvertIntoMulti = False Then
             ' if data file is also not present give a warning and say that files are compatible.
 
-            tempcn = OpenDatabase(Filename)
+            masterDb = OpenDatabase(Filename)
 
 
             ' Get the export file name
             If txtDataFileName.Text.Trim.Length = 0 Then
-                Compact(tempcn, Filename,)
+                Compact(masterDb, Filename,)
                 ' So close the database
-                tempcn.Close()
+                masterDb.Close()
             Else
                 ' Only a master whose Company table has exactly 16 fields goes on. Any other
                 ' master leaves without the completion message and without a progress of 100.
-                If Not tempcn.TableDefs("Company").Fields.Count = 16 Then ' For export to other ERP
-                    tempcn.Close()
+                If Not masterDb.TableDefs("Company").Fields.Count = 16 Then ' For export to other ERP
+                    masterDb.Close()
                     Exit Sub
                 End If
                 Filename = txtDataFileName.Text
@@ -289,7 +289,7 @@ Partial Public Class frmWizard
                 End If
 
                 ' First compact the source into the master then close it.
-                tempcn.Close()
+                masterDb.Close()
                 ' This compacts the export file in place, and only after the master connection is
                 ' closed.
                 Compact(Filename, Filename,)
