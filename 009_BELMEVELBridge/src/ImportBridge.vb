@@ -285,17 +285,17 @@ Public Class ImportBridge
         rsAlloc.Open("SELECT * FROM AccountingAllocations WHERE 1 = 0", cn, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         mainIterForTransaction = navForTransaction.Select("//VOUCHER", nsmgr)
         While mainIterForTransaction.MoveNext()
-            Dim v As XPathNavigator = mainIterForTransaction.Current
-            Dim typeName As String = ChildText(v, "VOUCHERTYPENAME")
-            If typeName = "" Then typeName = v.GetAttribute("VCHTYPE", "")
-            Dim party As String = ChildText(v, "PARTYLEDGERNAME")
+            Dim voucherNode As XPathNavigator = mainIterForTransaction.Current
+            Dim typeName As String = ChildText(voucherNode, "VOUCHERTYPENAME")
+            If typeName = "" Then typeName = voucherNode.GetAttribute("VCHTYPE", "")
+            Dim party As String = ChildText(voucherNode, "PARTYLEDGERNAME")
             rsVouchers.AddNew()
             rsVouchers.Fields("EntityType").Value = typeName
             If typeName <> "" Then rsVouchers.Fields("VoucherTypesID").Value = AddMaster(rsVoucherType, pVoucherTypes, "VoucherTypesID", "Name", typeName)
-            rsVouchers.Fields("VoucherNumber").Value = ChildText(v, "VOUCHERNUMBER")
-            rsVouchers.Fields("VoucherDate").Value = Date.ParseExact(ChildText(v, "DATE"), "yyyyMMdd", Globalization.CultureInfo.InvariantCulture)
-            rsVouchers.Fields("Narration").Value = ChildText(v, "NARRATION")
-            rsVouchers.Fields("Guid").Value = ChildText(v, "GUID")
+            rsVouchers.Fields("VoucherNumber").Value = ChildText(voucherNode, "VOUCHERNUMBER")
+            rsVouchers.Fields("VoucherDate").Value = Date.ParseExact(ChildText(voucherNode, "DATE"), "yyyyMMdd", Globalization.CultureInfo.InvariantCulture)
+            rsVouchers.Fields("Narration").Value = ChildText(voucherNode, "NARRATION")
+            rsVouchers.Fields("Guid").Value = ChildText(voucherNode, "GUID")
             If party <> "" Then
                 rsVouchers.Fields("PartyName").Value = party
                 rsVouchers.Fields("PartyLedgerID").Value = LedgerId(rsLedger, party)
@@ -303,7 +303,7 @@ Public Class ImportBridge
             rsVouchers.Update()
             Dim vouchersId As Integer = CInt(rsVouchers.Fields("VouchersID").Value)
             Dim index As Integer = 0
-            Dim entries As XPathNodeIterator = v.Select("ALLLEDGERENTRIES.LIST | LEDGERENTRIES.LIST", nsmgr)
+            Dim entries As XPathNodeIterator = voucherNode.Select("ALLLEDGERENTRIES.LIST | LEDGERENTRIES.LIST", nsmgr)
             While entries.MoveNext()
                 Dim ledger As String = ChildText(entries.Current, "LEDGERNAME")
                 If ledger = "" Then Continue While
