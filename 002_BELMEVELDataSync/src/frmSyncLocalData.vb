@@ -100,16 +100,16 @@ Public Class frmSyncLocalData
 
     Private Sub CloseAllOpenedCompanies()
         Dim Grid As FileGrid
-        Dim CurrentRow As System.Int32
+        Dim rowIndex As System.Int32
 
         Grid = WinApplication.Instance.DBExplorer.gdCompanies
         ' Rows are walked from last to first so DeleteRow does not shift rows that have not been
         ' visited yet.
-        For CurrentRow = Grid.RowCount - 1 To 0 Step -1
+        For rowIndex = Grid.RowCount - 1 To 0 Step -1
             ' Only the current row's company is closed through CloseWorkingDatabase. Other rows
             ' are just removed from the grid.
-            If Grid.Row(CurrentRow) Is Grid.CurrentRow Then
-                If CloseWorkingDatabase(CType(WindowsAPIProxyFactory.Instance.WinAPIProxy.GetFile(Grid.Row(CurrentRow).CellValue(0), Me.Handle.ToInt32), CompanyXNetFile)) Then
+            If Grid.Row(rowIndex) Is Grid.CurrentRow Then
+                If CloseWorkingDatabase(CType(WindowsAPIProxyFactory.Instance.WinAPIProxy.GetFile(Grid.Row(rowIndex).CellValue(0), Me.Handle.ToInt32), CompanyXNetFile)) Then
                     WinApplication.Instance.UserInterface.SelectPage(PageNames.DataView)
                 Else
                     ' If the close fails, the loop stops and this row and every row above it stay
@@ -117,7 +117,7 @@ Public Class frmSyncLocalData
                     Return
                 End If
             End If
-            Grid.DeleteRow(CurrentRow)
+            Grid.DeleteRow(rowIndex)
         Next
     End Sub
 
