@@ -424,16 +424,16 @@ Public Class UpdateDatabase
         rsTarget.Open("SELECT * FROM " & tName, TargetConnection, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockBatchOptimistic, CommandTypeEnum.adCmdText)
 
         ''changing the guid which are not inserted due to error in other new data.
-        Dim tpmRecordset As New Recordset
-        tpmRecordset.Open("SELECT MasterID FROM " & tName & " where ValidationCode = 0", TargetConnection, CursorTypeEnum.adOpenDynamic)
-        Dim strMid As String
-        Do Until tpmRecordset.EOF
+        Dim rsUnvalidated As New Recordset
+        rsUnvalidated.Open("SELECT MasterID FROM " & tName & " where ValidationCode = 0", TargetConnection, CursorTypeEnum.adOpenDynamic)
+        Dim oldMasterID As String
+        Do Until rsUnvalidated.EOF
             ' Appending "" turns DBNull into an empty string.
-            strMid = tpmRecordset.Fields.Item(0).Value & ""
+            oldMasterID = rsUnvalidated.Fields.Item(0).Value & ""
             ' Every row sharing the old MasterID gets the same new GUID, because the WHERE clause
             ' matches them all.
-            TargetConnection.Execute("UPDATE " & tName & " SET MasterID = '" & Guid.NewGuid.ToString() & "' WHERE MasterID = '" & Replace(strMid, "'", "''") & "'")
-            tpmRecordset.MoveNext()
+            TargetConnection.Execute("UPDATE " & tName & " SET MasterID = '" & Guid.NewGuid.ToString() & "' WHERE MasterID = '" & Replace(oldMasterID, "'", "''") & "'")
+            rsUnvalidated.MoveNext()
         Loop
 
         rsSource.Close()
@@ -679,11 +679,11 @@ Public Class UpdateRecords
         Dim DR As ADODB.Recordset
         DR = New Recordset
         DR.Open(str, TargetConnection)
-        Dim STR1 As String = "INSERT INTO LEDGERADDRESSCOUNT (LedgerID) VALUES ({0})"
+        Dim insertLedgerAddressCount As String = "INSERT INTO LEDGERADDRESSCOUNT (LedgerID) VALUES ({0})"
         Do Until DR.EOF
             ' A LEDGERADDRESSCOUNT row is added only for ledgers whose LedgerAddressCount is null.
             If DR.Fields.Item(0).Value Is DBNull.Value Then
-                TargetConnection.Execute(String.Format(STR1, DR.Fields.Item(1).Value)).Close()
+                TargetConnection.Execute(String.Format(insertLedgerAddressCount, DR.Fields.Item(1).Value)).Close()
             End If
             DR.MoveNext()
         Loop
