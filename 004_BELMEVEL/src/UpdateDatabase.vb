@@ -238,8 +238,8 @@ Public Class UpdateDatabase
     ''' </summary>
     Private Function LoopForField(ByVal colTarget As ADOX.Column, ByVal colSource As ADOX.Column, ByVal PK As Boolean, Optional ByVal Unique As Boolean = False) As Collection
         Dim cResult As New Collection
-        Dim iCol As New Field
-        With iCol
+        Dim columnField As New Field
+        With columnField
             .Name = colTarget.Name
             .AutoIncrement = (colTarget.Properties("AutoIncrement").Value = True)
             .PrimaryKey = (colTarget.Properties("Primary Key").Value)
@@ -248,7 +248,7 @@ Public Class UpdateDatabase
             .Nullable = Not colSource.Properties("Nullable").Value
             .Unique = Unique
 
-            cResult.Add(iCol)
+            cResult.Add(columnField)
         End With
 
         Return cResult
@@ -469,34 +469,34 @@ Public Class UpdateDatabase
     End Sub
 
     Private Function LoopForFieldsWithoutTable(ByVal tSource As ADOX.Table) As Collection
-        Dim cTarget As New Collection
-        Dim iCol As Field
+        Dim cResult As New Collection
+        Dim columnField As Field
 
         Dim i As Integer
 
         For i = 0 To tSource.Columns.Count - 1
-            iCol = New Field
-            With iCol
+            columnField = New Field
+            With columnField
                 .Name = tSource.Columns(i).Name
                 .AutoIncrement = (tSource.Columns(i).Properties("AutoIncrement").Value)
                 .PrimaryKey = (tSource.Columns(i).Properties("Primary Key").Value)
                 .Nullable = tSource.Columns(i).Properties("Nullable").Value
                 .DataType = tSource.Columns(i).Type.ToString
                 .DefinedSize = tSource.Columns(i).DefinedSize
-                cTarget.Add(iCol)
+                cResult.Add(columnField)
             End With
 
         Next
 
-        Return cTarget
+        Return cResult
     End Function
 
     Private Function LoopForFieldsWithTable(ByVal colSource As ADOX.Column, ByVal tSource As ADOX.Table) As Collection
         Dim cResult As New Collection
 
-        Dim iCol As New Field
+        Dim columnField As New Field
 
-        With iCol
+        With columnField
             .Name = colSource.Name
             .AutoIncrement = (colSource.Properties("AutoIncrement").Value = True)
             .PrimaryKey = (colSource.Properties("Primary Key").Value)
@@ -504,7 +504,7 @@ Public Class UpdateDatabase
             .DataType = colSource.Type.ToString
             .DefinedSize = colSource.DefinedSize
 
-            cResult.Add(iCol)
+            cResult.Add(columnField)
         End With
 
         Return cResult
