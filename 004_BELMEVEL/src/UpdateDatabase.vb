@@ -367,7 +367,7 @@ Public Class UpdateDatabase
     ''' <summary>
     ''' Inserts by position without a column list, so the source column order must match the target.
     ''' </summary>
-    Private Sub AddNewDataInTable(ByVal tName As ADOX.Table, ByVal sDataLocation As String)
+    Private Sub AddNewDataInTable(ByVal targetTable As ADOX.Table, ByVal sDataLocation As String)
 
         Dim sSQL As String, sData As String = ""
         Dim i As Integer
@@ -375,7 +375,7 @@ Public Class UpdateDatabase
 
         '' Convert all the rows to text.
         rsSource = New Recordset
-        rsSource.Open("select * from " & tName.Name, SourceConnection, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
+        rsSource.Open("select * from " & targetTable.Name, SourceConnection, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
 
         Do Until rsSource.EOF
             sData = ""
@@ -399,7 +399,7 @@ Public Class UpdateDatabase
             Next
 
             ' Trailing commas are trimmed: "1,'a'," becomes "1,'a'".
-            sSQL = "insert Into " & tName.Name & " values(" & sData.TrimEnd(",") & ")"
+            sSQL = "insert Into " & targetTable.Name & " values(" & sData.TrimEnd(",") & ")"
             TargetConnection.Execute(sSQL).Close()
 
             rsSource.MoveNext()
