@@ -174,7 +174,7 @@ Public Class UpdateSQLDatabase
 
 
         Dim colFields As Collection
-        Dim fname As Integer
+        Dim fieldNumber As Integer
         Dim bfirst As Boolean
 
         cnTarget.Open(gCon.GetDestinationProvider & GetDatabase)
@@ -197,7 +197,7 @@ Public Class UpdateSQLDatabase
                 Dim j As Integer
                 j = colFields.Count
                 bfirst = True
-                fname = 1
+                fieldNumber = 1
                 For Each objField As FieldSQL In colFields
                     If bfirst = True Then
                         bfirst = False
@@ -218,7 +218,7 @@ Public Class UpdateSQLDatabase
                     Else
                         ValueData = ValueData & rsMaster.Fields(objField.Name).Value.ToString
                     End If
-                    fname = fname + 1
+                    fieldNumber = fieldNumber + 1
                 Next
                 ValueData = sinsertData & " VALUES " & ValueData & ")"
                 cnTarget.Execute(ValueData)
@@ -296,14 +296,14 @@ Public Class UpdateSQLDatabase
         For Each Colfield As ADOX.Column In tMaster.Columns
             tNew.Fields.Add(LoopForField(tMaster.Columns(Colfield.Name), cTarget.Tables(tName).Columns(Colfield.Name), (tMaster.Columns(Colfield.Name).Name = SQL_MASTERSETTING_CHILD_FOREIGNKEY)))
         Next
-        Dim q As String
-        Dim qq As String
-        q = tNew.ToString
-        cnTarget.Execute(q)
-        qq = tNew.CreateAlterAdd()
+        Dim createQuery As String
+        Dim alterQuery As String
+        createQuery = tNew.ToString
+        cnTarget.Execute(createQuery)
+        alterQuery = tNew.CreateAlterAdd()
         ' The ALTER statement runs only when CreateAlterAdd returned text.
-        If Not qq = "" Then
-            cnTarget.Execute(qq)
+        If Not alterQuery = "" Then
+            cnTarget.Execute(alterQuery)
         End If
 
         rsMaster.Close()
@@ -313,7 +313,7 @@ Public Class UpdateSQLDatabase
 
 #Region "To Add the Data in the Table..."
     'To add the Data in the Table.....New Table aya hai newly created which doesn't contain any data therefore we need to add new data in it .....! 
-    Private Sub AddNewDataInTable(ByVal tName As ADOX.Table, ByVal sDataLocation As String)
+    Private Sub AddNewDataInTable(ByVal targetTable As ADOX.Table, ByVal sDataLocation As String)
         Dim cnTarget As New ADODB.Connection
         Dim sSql As String
         Dim tChild As ADOX.Table
@@ -323,22 +323,22 @@ Public Class UpdateSQLDatabase
         Dim rsMaster As New ADODB.Recordset
 
         Dim colFields As Collection
-        Dim fname As Integer
+        Dim fieldNumber As Integer
         Dim bfirst As Boolean
 
         'Drop this New_ SQL_ITEM
-        sSql = "SELECT * FROM " & tName.Name & " WHERE 1 <> 1"
+        sSql = "SELECT * FROM " & targetTable.Name & " WHERE 1 <> 1"
         ' WHERE 1 <> 1 matches no rows, so this opens only the field layout.
         rsMaster.Open(sSql, cnTarget, ADODB.CursorTypeEnum.adOpenDynamic)
 
-        colFields = LoopForFieldsWithoutTable(tName)
+        colFields = LoopForFieldsWithoutTable(targetTable)
         For Each objField As FieldSQL In colFields
-            fname = 1
+            fieldNumber = 1
             bfirst = True
             For Each Item As ADOX.Table In cTarget.Tables
                 rsMaster = Nothing
                 rsChild = Nothing
-                If Item.Name = tName.Name Then
+                If Item.Name = targetTable.Name Then
                     rsMaster = New ADODB.Recordset
                     rsMaster.Open(runModifiedSQLQuery("SELECT * FROM " & Item.Name & ""), cnTarget, ADODB.CursorTypeEnum.adOpenDynamic)
                     Do While Not rsMaster.EOF
