@@ -549,10 +549,10 @@ Public Class UpdateSQLDatabase
         Dim sngOpeningBalance As Single
         Dim sngClosingBalance As Single
         Dim sngTotalBalance As Single
-        Dim sgnCreditBalance As Single
+        Dim sngCreditBalance As Single
         Dim sngDebitBalance As Single
         Dim rsOpeningBal As New ADODB.Recordset
-        Dim rsClosingBlvc As New ADODB.Recordset
+        Dim rsClosingBal As New ADODB.Recordset
         Dim rsLedClosingBal As New ADODB.Recordset
        
 
@@ -607,13 +607,13 @@ Public Class UpdateSQLDatabase
 
                 ' BETWEEN includes both gFromDate and gToDate.
                 sSql = "SELECT sum(IIF(DEBITAMOUNT = 0,0,DEBITAMOUNT)) As DebitBalance, sum(IIF(CREDITAMOUNT = 0,0,CREDITAMOUNT)) as CreditBalance FROM SQL_TRNACCOUNTS WHERE SQL_TRNACCOUNTS.LEDGER_MNO = " & LedgerID & " AND SQL_TRNACCOUNTS.VOUCHERDATE between #" & Format(gFromDate, GetSysFormat("shortdate")) & "# and #" & Format(gToDate, GetSysFormat("shortdate")) & "#"
-                rsClosingBlvc.Open(sSql, cnTarget, ADODB.CursorTypeEnum.adOpenDynamic)
+                rsClosingBal.Open(sSql, cnTarget, ADODB.CursorTypeEnum.adOpenDynamic)
 
                 'Debit Amount calculation after the given date considering The Credit Balance ..!
-                If rsClosingBlvc.RecordCount <> 0 Then
-                    sngDebitBalance = IIf(IsDBNull(rsClosingBlvc.Fields.Item("DebitBalance").Value), 0, rsClosingBlvc.Fields.Item("DebitBalance").Value)
-                    sgnCreditBalance = IIf(IsDBNull(rsClosingBlvc.Fields.Item("CreditBalance").Value), 0, rsClosingBlvc.Fields.Item("CreditBalance").Value)
-                    sngClosingBalance = sngOpeningBalance + sngDebitBalance - sgnCreditBalance
+                If rsClosingBal.RecordCount <> 0 Then
+                    sngDebitBalance = IIf(IsDBNull(rsClosingBal.Fields.Item("DebitBalance").Value), 0, rsClosingBal.Fields.Item("DebitBalance").Value)
+                    sngCreditBalance = IIf(IsDBNull(rsClosingBal.Fields.Item("CreditBalance").Value), 0, rsClosingBal.Fields.Item("CreditBalance").Value)
+                    sngClosingBalance = sngOpeningBalance + sngDebitBalance - sngCreditBalance
                     sngTotalBalance = sngTotalBalance + sngClosingBalance
                 End If
 
@@ -622,7 +622,7 @@ Public Class UpdateSQLDatabase
         Next
 
 
-        rsClosingBlvc.Close()
+        rsClosingBal.Close()
         rsOpeningBal.Close()
 
        
@@ -701,22 +701,22 @@ Public Class TableSQL
     Public Fields As Collection
 
     Public Overrides Function ToString() As String
-        Dim cl As String
+        Dim fieldDefinition As String
         Dim str As String
-        cl = ""
+        fieldDefinition = ""
 
         str = "CREATE TABLE [" & Name & "]" & EndLine
         For Each Field As FieldSQL In Fields
-            cl = Field.ToCreateTable()
-            ' An empty field definition ends the list. With no fields at all, cl stays empty and
+            fieldDefinition = Field.ToCreateTable()
+            ' An empty field definition ends the list. With no fields at all, fieldDefinition stays empty and
             ' nothing is returned.
-            If cl = "" Then
+            If fieldDefinition = "" Then
                 Exit For
             End If
             str &= Field.ToCreateTable() & EndLine
         Next
 
-        If cl <> "" Then
+        If fieldDefinition <> "" Then
             Return str & " " & ")"
         Else
             Return ""
@@ -726,18 +726,18 @@ Public Class TableSQL
 
     Public Function CreateAlterAdd() As String
         Dim str As String
-        Dim cl As String
-        cl = ""
+        Dim fieldDefinition As String
+        fieldDefinition = ""
         str = "ALTER TABLE [" & Name & "] ADD "  'ALTER TABLE [SQL_ITEM] ADD NEWSFLA Number;
         For Each Field As FieldSQL In Fields
-            cl = Field.ToCreateTable()
-            If cl = "" Then
+            fieldDefinition = Field.ToCreateTable()
+            If fieldDefinition = "" Then
                 Exit For
             End If
             str &= Field.ToCreateTable()
         Next
 
-        If cl = "" Then
+        If fieldDefinition = "" Then
             Return ""
         Else
             ' Cutting two characters removes the trailing ", " of the last field, so the last
