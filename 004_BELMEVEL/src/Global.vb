@@ -152,12 +152,12 @@ Public Module [Global]
     ''' </summary>
     Public Function XCopy(ByVal obj As Object) As Object
         Try
-            Return DirectCast(obj.GetType.InvokeMember( _
+            Return obj.GetType.InvokeMember( _
                 "MemberwiseClone", _
                 Reflection.BindingFlags.InvokeMethod Or _
                 Reflection.BindingFlags.Instance Or _
                 Reflection.BindingFlags.NonPublic, _
-                Nothing, obj, Nothing), Object)
+                Nothing, obj, Nothing)
         Catch ex As Exception
             Throw ex
         End Try
