@@ -103,27 +103,27 @@ Public Module [Global]
     ''' </summary>
     Public Function CleanUpQuery(ByVal query As String) As String
 
-        Dim query2 As String = query
+        Dim cleanedQuery As String = query
         Dim regex As System.Text.RegularExpressions.Regex
 
         'carriage return
         regex = New System.Text.RegularExpressions.Regex(ControlChars.Cr)
-        query2 = regex.Replace(query2, " ")
+        cleanedQuery = regex.Replace(cleanedQuery, " ")
 
         'line feed
         regex = New System.Text.RegularExpressions.Regex(ControlChars.Lf)
-        query2 = regex.Replace(query2, " ")
+        cleanedQuery = regex.Replace(cleanedQuery, " ")
 
         'extra whitespace
         regex = New System.Text.RegularExpressions.Regex("\s\s")
-        query2 = regex.Replace(query2, " ")
+        cleanedQuery = regex.Replace(cleanedQuery, " ")
 
         'extra whitespace
         regex = New System.Text.RegularExpressions.Regex("\s\s")
-        query2 = regex.Replace(query2, " ")
+        cleanedQuery = regex.Replace(cleanedQuery, " ")
 
         'return new query
-        Return query2
+        Return cleanedQuery
 
     End Function
 
