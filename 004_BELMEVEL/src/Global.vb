@@ -258,12 +258,12 @@ Public Module [Global]
     ''' </summary>
     Public Function Copy(ByVal source As Object, ByVal target As Object) As Boolean
 
-        For Each p0 As System.Reflection.PropertyInfo In target.GetType().GetProperties()
+        For Each targetProperty As System.Reflection.PropertyInfo In target.GetType().GetProperties()
             Try
-                For Each p As System.Reflection.PropertyInfo In source.GetType().GetProperties()
-                    If p0.Name = p.Name Then
-                        Dim prevValue = p.GetValue(source, Nothing)
-                        p0.SetValue(target, prevValue, Nothing)
+                For Each sourceProperty As System.Reflection.PropertyInfo In source.GetType().GetProperties()
+                    If targetProperty.Name = sourceProperty.Name Then
+                        Dim prevValue = sourceProperty.GetValue(source, Nothing)
+                        targetProperty.SetValue(target, prevValue, Nothing)
                     End If
                 Next
             Catch ex As Exception
@@ -279,12 +279,12 @@ Public Module [Global]
     ''' </summary>
     Public Function CopyAll(ByVal source As Object, ByVal target As Object) As Boolean
 
-        For Each p0 As System.Reflection.PropertyInfo In target.GetType().GetProperties()
+        For Each targetProperty As System.Reflection.PropertyInfo In target.GetType().GetProperties()
             Try
-                For Each p As System.Reflection.PropertyInfo In source.GetType().GetProperties()
-                    If p0.Name = p.Name Then
-                        Dim prevValue = p.GetValue(source, Nothing)
-                        p0.SetValue(target, prevValue, Nothing)
+                For Each sourceProperty As System.Reflection.PropertyInfo In source.GetType().GetProperties()
+                    If targetProperty.Name = sourceProperty.Name Then
+                        Dim prevValue = sourceProperty.GetValue(source, Nothing)
+                        targetProperty.SetValue(target, prevValue, Nothing)
                     End If
                 Next
             Catch ex As Exception
@@ -624,19 +624,19 @@ Public Module [Global]
     ''' Only the company's own symbol, compared as an exact string, gets the company's decimal
     ''' places and spacing; any other symbol gets 2 decimals and no space.
     ''' </summary>
-    Private Function GetCulture(ByVal currenySymbol As String) As CultureInfo
+    Private Function GetCulture(ByVal currencySymbol As String) As CultureInfo
 
         'get culture based on currency symbol
         Dim culture As CultureInfo
 
-        If currenySymbol = gCompany.CurrencySymbol Then
+        If currencySymbol = gCompany.CurrencySymbol Then
             Dim symbolSuffixed As Boolean = gCompany.SuffixedSymbol
             Dim decimalPlaces As Integer = gCompany.DecimalPlaces
             Dim hasSpace As Boolean = gCompany.SpaceBtwSymbol
             Dim inMillions As Boolean = gCompany.InMillions
-            culture = GetCulture(currenySymbol, decimalPlaces, symbolSuffixed, hasSpace, inMillions)
+            culture = GetCulture(currencySymbol, decimalPlaces, symbolSuffixed, hasSpace, inMillions)
         Else
-            culture = GetCulture(currenySymbol, 2, False, False, False)
+            culture = GetCulture(currencySymbol, 2, False, False, False)
         End If
 
         Return culture
