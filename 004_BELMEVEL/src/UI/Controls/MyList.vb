@@ -88,7 +88,7 @@ Public Class MyList
         End Get
     End Property
 
-    Private Sub mControlCollection_ControlAdded(ByVal sender As Object, ByVal e As RowEventArgs) Handles mIRowCollection.ControlAdded
+    Private Sub mIRowCollection_ControlAdded(ByVal sender As Object, ByVal e As RowEventArgs) Handles mIRowCollection.ControlAdded
         If TypeOf e.Row Is BaseRow Then
             AddHandler e.Row.GotFocus, AddressOf ItemRow_GotFocus
             AddHandler e.Row.LostFocus, AddressOf ItemRow_LostFocus
@@ -100,14 +100,14 @@ Public Class MyList
         End If
     End Sub
 
-    Private Sub mControlCollection_ControlChanged(ByVal sender As Object, ByVal e As RowEventArgs) Handles mIRowCollection.ControlChanged
+    Private Sub mIRowCollection_ControlChanged(ByVal sender As Object, ByVal e As RowEventArgs) Handles mIRowCollection.ControlChanged
         If IsUpdating() = False Then
             LayoutRows()
             UpdateScollbar()
         End If
     End Sub
 
-    Private Sub mControlCollection_ControlRemoved(ByVal sender As Object, ByVal e As RowEventArgs) Handles mIRowCollection.ControlRemoved
+    Private Sub mIRowCollection_ControlRemoved(ByVal sender As Object, ByVal e As RowEventArgs) Handles mIRowCollection.ControlRemoved
         If TypeOf e.Row Is BaseRow Then
             ' Detaches the handlers attached in ControlAdded, so a removed row no longer marks
             ' this list as focused.
