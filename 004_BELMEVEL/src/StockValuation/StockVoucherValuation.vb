@@ -257,15 +257,15 @@ Public MustInherit Class BaseValuationMethod
     ''' rate wins.
     ''' </summary>
     Protected Sub AdjustQuantitiesTrackingNumber(ByRef filteredStockVouchers As StockVoucherCollection, ByRef stockVouchers As StockVoucherCollection)
-        Dim dr As StockVoucher, vs As StockVoucher
+        Dim dr As StockVoucher, matchingVoucher As StockVoucher
         For i As Integer = 0 To filteredStockVouchers.Count - 1
             dr = filteredStockVouchers(i)
             Dim filters As New ArrayList
             filters.Add(New RecordFilter(eFieldNames.TrackingNumber, FilterCompareOperator.Is, dr.TrackingNumber))
             Dim matchingVouchers As StockVoucherCollection = GetFilteredVouchers(stockVouchers, filters)
             For k As Int32 = 0 To matchingVouchers.Count - 1
-                vs = matchingVouchers(k)
-                vs.SetOverridePrerate(dr.Rate)
+                matchingVoucher = matchingVouchers(k)
+                matchingVoucher.SetOverridePrerate(dr.Rate)
             Next
         Next
     End Sub
@@ -329,11 +329,11 @@ Public Class AverageValuationMethod
 
 
     Public Sub AdjustQuantities(ByRef stockVouchers As StockVoucherCollection, ByVal filters As System.Collections.ArrayList) Implements IValuationMethod.AdjustQuantities
-        Dim stockItemID As Int32 = -1, sv As StockVoucher, uniqueItemName As String, avgRateaa As Decimal
+        Dim stockItemID As Int32 = -1, sv As StockVoucher, uniqueItemName As String, averageRate As Decimal
         For i As Integer = 0 To stockVouchers.Count - 1
             sv = stockVouchers.Item(i)
-            avgRateaa = GetAvgRate(i, stockVouchers, stockItemID, uniqueItemName)
-            sv.SetOverridePrerate(avgRateaa)
+            averageRate = GetAvgRate(i, stockVouchers, stockItemID, uniqueItemName)
+            sv.SetOverridePrerate(averageRate)
 
         Next
     End Sub
