@@ -202,13 +202,13 @@ Public Class UpdateChild
     Public Sub UpdateVoucherType()
 
         Dim sSQL As String = "SELECT * from VoucherType Order by BaseVoucherTypeID,VoucherTypeID asc"
-        Dim daGroup As SqlDataAdapter
+        Dim daVoucherType As SqlDataAdapter
         Dim dt As New DataTable
         Dim i As Integer
         Dim column() As Integer = {0}
 
-        daGroup = New SqlDataAdapter(sSQL, SqlConnection)
-        daGroup.Fill(dt)
+        daVoucherType = New SqlDataAdapter(sSQL, SqlConnection)
+        daVoucherType.Fill(dt)
 
         For i = 0 To dt.Rows.Count - 1
             childTree.Clear()
@@ -247,15 +247,15 @@ Public Class UpdateChild
 
     <Obsolete("Obsolete in version 1.4.0.5")> _
     Private Function GetSequence(ByVal ID As Integer) As Integer
-        Dim daGroup As OleDbDataAdapter
+        Dim daVoucherType As OleDbDataAdapter
         Dim dt As New DataTable
         Dim found As Boolean
         Dim i As Integer
 
         ' This reads through the OleDb Connection, not SqlConnection, so Connection must be set.
         ' The result is 0 when no row exists or Sequence is null.
-        daGroup = New OleDbDataAdapter("SELECT * From VoucherType WHERE VoucherTypeID = " & ID, cn)
-        daGroup.Fill(dt)
+        daVoucherType = New OleDbDataAdapter("SELECT * From VoucherType WHERE VoucherTypeID = " & ID, cn)
+        daVoucherType.Fill(dt)
 
         For i = 0 To dt.Rows.Count - 1
 
