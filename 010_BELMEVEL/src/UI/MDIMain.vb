@@ -142,9 +142,9 @@ Partial Public Class MDIMain
     ''' <remarks></remarks>
     Private Sub LoadImagesForControls()
         'bbiMyTplusplus
-        Dim imlm As New ImageList
-        imlm.Images.Add(Resources.LoadIcon("mytpp.ico")) '0
-        Me.BarManager1.Images = imlm
+        Dim barImages As New ImageList
+        barImages.Images.Add(Resources.LoadIcon("mytpp.ico")) '0
+        Me.BarManager1.Images = barImages
         bbiMyTplusplus.ImageIndex = 0
 
     End Sub
