@@ -248,10 +248,10 @@ Friend Class WindowFactory
         Dim firstOfKind As Func(Of Integer, Integer) = Function(k) CInt(New DBMisc().ExecuteQueryReturnField("SELECT ISNULL(MIN(VoucherType_Id), 0) FROM VoucherType WHERE TypeOfVoucher = @p0", k))
         Dim frm As Form = Nothing
         Select Case name
-            Case "POS Invoice" : frm = New BELMEVEL.Transaction.frmPOS(Global.BELMEVEL.VoucherType.Abbr.Sales, firstOfKind(20))
+            Case "POS Invoice" : frm = New BELMEVEL.Transaction.frmPOS(Global.BELMEVEL.VoucherType.Abbr.Sales, firstOfKind(CInt(Global.BELMEVEL.Masters.General1.VouchTypeMaster.Sales)))
             Case "Physical Stock Worksheet" : frm = New BELMEVEL.Transaction.frmPhysicalStockWorksheet()
-            Case "Process Journal" : frm = New BELMEVEL.Transaction.frmProcessJournal(Global.BELMEVEL.VoucherType.Abbr.Stock_Journal, firstOfKind(23))
-            Case "Manufacturing Order" : frm = New BELMEVEL.Transaction.frmManufacturingProcessOrder(Global.BELMEVEL.VoucherType.Abbr.Manufacturing_Journal, firstOfKind(26), False)
+            Case "Process Journal" : frm = New BELMEVEL.Transaction.frmProcessJournal(Global.BELMEVEL.VoucherType.Abbr.Stock_Journal, firstOfKind(CInt(Global.BELMEVEL.Masters.General1.VouchTypeMaster.Stock_Journal)))
+            Case "Manufacturing Order" : frm = New BELMEVEL.Transaction.frmManufacturingProcessOrder(Global.BELMEVEL.VoucherType.Abbr.Manufacturing_Journal, firstOfKind(CInt(Global.BELMEVEL.Masters.General1.VouchTypeMaster.Manufacturing_Journal)), False)
             Case "Commission Journal" : frm = New BELMEVEL.Transaction.frmCommissionJournal("frmCommissionJournal")
             Case "Excise Payment" : frm = New BELMEVEL.Transaction.frmExcisePymtRcptNew(Global.BELMEVEL.VoucherType.Abbr.Payment, False)
             Case "Quick Payments" : frm = New BELMEVEL.Transaction.frmQuickPayments("frmQuickPayments")
