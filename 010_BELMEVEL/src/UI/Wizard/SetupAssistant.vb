@@ -91,8 +91,8 @@ Friend Class SetupAssistant
 
         ' The page name is resolved only at run time, so a misspelt name fails here, not at
         ' compile time.
-        Dim ol As Object = Activator.CreateInstance(PageType(sCurrentID))  ' late binding
-        Dim p As IWizardPage = CType(ol, IWizardPage)
+        Dim pageObject As Object = Activator.CreateInstance(PageType(sCurrentID))  ' late binding
+        Dim p As IWizardPage = CType(pageObject, IWizardPage)
         ' Initialize hands the page this controller before it is shown.
         p.Initialize(Me)
         Return p
@@ -233,7 +233,7 @@ Friend Class SetupAssistant
             ' PageCollection, and the feature, service tax and fiscal year details are read back
             ' from magSAPage before it shows.
             Case "BELMEVEL.UI.Wizard.Completion"
-                Dim ol As New BELMEVEL.Completion
+                Dim completionPage As New BELMEVEL.Completion
 
                 Me.ButtonNext.Text = "Finish"
 
@@ -247,11 +247,11 @@ Friend Class SetupAssistant
                     PageCollection("FBT") = .EnableFBT
                     PageCollection("TCS") = .IsTCSApplicable
                 End With
-                ol.SummaryString = ol.GenerateSummary(PageCollection)
+                completionPage.SummaryString = completionPage.GenerateSummary(PageCollection)
                 FeatureSet = magSAPage.FeaturesT()
                 SaveSTDetails = magSAPage.serviceTax()
                 SaveFiscalYearDetails = magSAPage.fiscalYear()
-                ShowPage(ol)
+                ShowPage(completionPage)
 
             Case Else
 
