@@ -47,17 +47,17 @@ Public Class Events
     ''' </summary>
 
     Public Shared Sub NotifyLogon()
-        Dim ss As New ScheduledTasks
+        Dim taskScheduler As New ScheduledTasks
         Dim TaskNames As String()
 
-        TaskNames = ss.GetTaskNames
+        TaskNames = taskScheduler.GetTaskNames
         Dim lp As Integer
         ' The loop is bounded by Count but indexes the array from GetTaskNames, so the two must
         ' report the same number of tasks.
-        For lp = 0 To ss.Count - 1
+        For lp = 0 To taskScheduler.Count - 1
             Dim dr As DSTasks.TriggersRow
             Dim tsk As Task
-            tsk = ss.OpenTask(TaskNames(lp))
+            tsk = taskScheduler.OpenTask(TaskNames(lp))
             For Each dr In tsk.Row.GetChildRows("FK_Triggers_Tasks")
                 ' Exit For runs the task once, even when several of its triggers fire on login.
                 If dr.Type = TaskExec.NewLogin Then
@@ -69,17 +69,17 @@ Public Class Events
     End Sub
 
     Public Shared Sub NotifyBackup()
-        Dim ss As New ScheduledTasks
+        Dim taskScheduler As New ScheduledTasks
         Dim t As Task
         Dim TaskNames As String()
 
-        TaskNames = ss.GetTaskNames
-        For lp As Integer = 0 To ss.Count - 1
-            t = ss.OpenTask(TaskNames(lp))
+        TaskNames = taskScheduler.GetTaskNames
+        For lp As Integer = 0 To taskScheduler.Count - 1
+            t = taskScheduler.OpenTask(TaskNames(lp))
             For Each dr As DSTasks.TriggersRow In t.Row.GetChildRows("FK_Triggers_Tasks")
                 ' A backup trigger counts only on a TaskSpecial task. Backup triggers on other
                 ' task types are ignored.
-                If dr.Type = TaskExec.Backup AndAlso ss.IsOfType(TaskNames(lp), TaskType.TaskSpecial) Then
+                If dr.Type = TaskExec.Backup AndAlso taskScheduler.IsOfType(TaskNames(lp), TaskType.TaskSpecial) Then
                     t.Run()
                     Exit For
                 End If
