@@ -47,12 +47,12 @@ Public Module BackupGlobals
     Public Function GetByteString(ByVal bytes As Long) As String
         Dim units() As String = {"bytes", "KB", "MB", "GB"}
         Dim size As Double = bytes
-        Dim u As Integer = 0
-        Do While size >= 1024 AndAlso u < units.Length - 1
+        Dim unitIndex As Integer = 0
+        Do While size >= 1024 AndAlso unitIndex < units.Length - 1
             size /= 1024
-            u += 1
+            unitIndex += 1
         Loop
-        Return If(u = 0, bytes & " bytes", size.ToString("0.0") & " " & units(u))
+        Return If(unitIndex = 0, bytes & " bytes", size.ToString("0.0") & " " & units(unitIndex))
     End Function
 
     ''' <summary>Closes the data environments (open recordsets) of the session.</summary>
