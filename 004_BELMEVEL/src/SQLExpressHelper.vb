@@ -36,29 +36,29 @@ Public Class SQLExpressHelper
             ' The date parts are not zero-padded. Month 1 day 11 and month 11 day 1 both give
             ' "111" in the name.
             Dim stringFilename As String = databaseName & " - " & Date.Now.Year & Date.Now.Month & Date.Now.Day & Date.Now.Hour & Date.Now.Minute & ".bak"
-            Dim bu As Smo.Backup
+            Dim smoBackup As Smo.Backup
 
-            bu = New Smo.Backup
+            smoBackup = New Smo.Backup
 
-            AddHandler bu.PercentCompleteEvent, AddressOf ProgressEventHandler
+            AddHandler smoBackup.PercentCompleteEvent, AddressOf ProgressEventHandler
 
-            bu.Database = databaseName
+            smoBackup.Database = databaseName
             ' The file goes into backupDirectory followed by "\". When backupDirectory is Nothing
             ' the path starts with "\".
-            bu.Devices.AddDevice(backupDirectory & "\" & stringFilename, Smo.DeviceType.File)
-            bu.Action = Smo.BackupActionType.Database
+            smoBackup.Devices.AddDevice(backupDirectory & "\" & stringFilename, Smo.DeviceType.File)
+            smoBackup.Action = Smo.BackupActionType.Database
 
             Try
                 ' Only the bare file name is returned. On an error a message box is shown and the
                 ' function returns Nothing.
-                bu.SqlBackup(.Databases(databaseName).Parent)
+                smoBackup.SqlBackup(.Databases(databaseName).Parent)
                 Return stringFilename
             Catch ex As Exception
                 MsgBox("Error - " & ex.ToString)
             End Try
 
-            RemoveHandler bu.PercentCompleteEvent, AddressOf ProgressEventHandler
-            bu = Nothing
+            RemoveHandler smoBackup.PercentCompleteEvent, AddressOf ProgressEventHandler
+            smoBackup = Nothing
         End With
     End Function
 
