@@ -63,30 +63,30 @@ Public Class SQLExpressHelper
     End Function
 
     Public Sub Restore(ByVal filename As String, ByVal newDatabaseName As String)
-        Dim rs As New Smo.Restore
+        Dim smoRestore As New Smo.Restore
         With SqlServerSelection
-            rs.Database = newDatabaseName
-            rs.Devices.AddDevice(filename, Smo.DeviceType.File)
+            smoRestore.Database = newDatabaseName
+            smoRestore.Devices.AddDevice(filename, Smo.DeviceType.File)
             ' Each file of the backup goes to newDatabaseName_Data.mdf or _Log.ldf (the names
             ' AttachDatabase reads) in the folder its database had.
-            For Each f As DataRow In rs.ReadFileList(SqlServerSelection).Rows
-                rs.RelocateFiles.Add(New Smo.RelocateFile(f("LogicalName"), IO.Path.Combine(IO.Path.GetDirectoryName(f("PhysicalName")), newDatabaseName & IIf(f("Type") = "L", "_Log.ldf", "_Data.mdf"))))
+            For Each f As DataRow In smoRestore.ReadFileList(SqlServerSelection).Rows
+                smoRestore.RelocateFiles.Add(New Smo.RelocateFile(f("LogicalName"), IO.Path.Combine(IO.Path.GetDirectoryName(f("PhysicalName")), newDatabaseName & IIf(f("Type") = "L", "_Log.ldf", "_Data.mdf"))))
             Next
-            rs.Action = Smo.RestoreActionType.Database
+            smoRestore.Action = Smo.RestoreActionType.Database
             ' An existing database with the same name is overwritten.
-            rs.ReplaceDatabase = True
+            smoRestore.ReplaceDatabase = True
             ' Progress is raised in steps of 10 percent.
-            rs.PercentCompleteNotification = 10 'Time Consumining Parameter
-            AddHandler rs.PercentCompleteEvent, AddressOf ProgressEventHandler
+            smoRestore.PercentCompleteNotification = 10 'Time Consumining Parameter
+            AddHandler smoRestore.PercentCompleteEvent, AddressOf ProgressEventHandler
 
             Try
-                rs.SqlRestore(SqlServerSelection)
+                smoRestore.SqlRestore(SqlServerSelection)
             Catch ex As Exception
                 MsgBox(ex.ToString)
             End Try
 
-            RemoveHandler rs.PercentCompleteEvent, AddressOf ProgressEventHandler
-            rs = Nothing
+            RemoveHandler smoRestore.PercentCompleteEvent, AddressOf ProgressEventHandler
+            smoRestore = Nothing
         End With
     End Sub
 
