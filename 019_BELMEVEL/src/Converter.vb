@@ -5,24 +5,24 @@ Public Module Converter
     ''' in both directions.
     ''' </summary>
     Public Function strCountry(ByVal iCountry As eCountry) As String
-        Dim strTemp As String
+        Dim countryName As String
         Select Case iCountry
             Case eCountry.Bangladesh
-                strTemp = "Bangladesh"
+                countryName = "Bangladesh"
             Case eCountry.Ghana
-                strTemp = "Ghana"
+                countryName = "Ghana"
             Case eCountry.India
-                strTemp = "India"
+                countryName = "India"
             Case eCountry.Nepal
-                strTemp = "Nepal"
+                countryName = "Nepal"
             Case eCountry.UAE
-                strTemp = "U.A.E."
+                countryName = "U.A.E."
             Case eCountry.World
-                strTemp = "Not Listed"
+                countryName = "Not Listed"
             Case Else
-                strTemp = "India"
+                countryName = "India"
         End Select
-        Return strTemp
+        Return countryName
     End Function
     ''' <summary>
     ''' This never throws for unrecognised text and maps it to India, the same fallback that
@@ -30,27 +30,27 @@ Public Module Converter
     ''' that calls Trim or ToLower.
     ''' </summary>
     Public Function intCountry(ByVal sCountry As String) As eCountry
-        Dim intTemp As eCountry
+        Dim country As eCountry
         ' ToLower follows the current culture. Under a culture with its own casing rules for "I",
         ' such as Turkish, "INDIA" does not become "india" and falls through to the fallback.
         Select Case sCountry.Trim.ToLower
             Case "bangladesh"
-                intTemp = eCountry.Bangladesh
+                country = eCountry.Bangladesh
             Case "ghana"
-                intTemp = eCountry.Ghana
+                country = eCountry.Ghana
             Case "india"
-                intTemp = eCountry.India
+                country = eCountry.India
             Case "nepal"
-                intTemp = eCountry.Nepal
+                country = eCountry.Nepal
             Case "u.a.e."
-                intTemp = eCountry.UAE
+                country = eCountry.UAE
             ' Both spellings are accepted, but strCountry only ever produces "Not Listed".
             Case "notlisted", "not listed"
-                intTemp = eCountry.World
+                country = eCountry.World
             Case Else
-                intTemp = eCountry.India
+                country = eCountry.India
         End Select
-        Return intTemp
+        Return country
     End Function
     Public Function strExciseTypeOfDuty(ByVal iExciseTypeOfDuty As eExciseTypeOfDuty) As String
         Select Case iExciseTypeOfDuty
