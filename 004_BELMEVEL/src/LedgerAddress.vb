@@ -79,17 +79,15 @@ Friend Class LedgerAddress
 #End Region
 
     Public Function DataQuery() As String Implements BELMEVEL.ILookupDataProvider.DataQuery
-        Dim lQuery As String
 
         ' The inner join drops ledgers without a matching address. The left joins keep addresses
         ' with no type or country, but in SQL Server a NULL AddressTypeName makes the +
         ' concatenation, and so Full Address, NULL.
-        lQuery = "Select LedgerID, LedgerName, AddressTypeName + ' - ' + Address as [Full Address], " & _
+        Return "Select LedgerID, LedgerName, AddressTypeName + ' - ' + Address as [Full Address], " & _
                             "CityTown, CountryName, Zipcode from tblLedgers " & _
                             "Inner Join tblAddress on tblLedgers.AddressID = tblAddress.AddressID " & _
                             "LEFT JOIN tblAddressType on tblAddress.AddressTypeID = tblAddressType.AddressTypeID " & _
                             "LEFT JOIN tblCountry on tblAddress.CountryID = tblCountry.CountryID"
-        Return lQuery
 
     End Function
 
