@@ -414,18 +414,15 @@ Module Module1
 
 #End Region
 
-    'Txn No. (1)
     Friend Function SaveToVouchers(ByRef dData As Scripting.Dictionary) As Integer
 
 
     End Function
 
-    'Txn No. (2)
     Friend Function SaveToVoucher(ByRef dData As Scripting.Dictionary, Optional ByRef lItemDetailsId As Integer = -1) As Integer
 
     End Function
 
-    'Txn No. (3)
     Friend Function SaveToItemDetails(ByRef dData As Scripting.Dictionary, Optional ByRef sTag As Decimal = -1, Optional ByRef lLocalVoucherId As Integer = -1) As Integer
 
 
@@ -442,25 +439,20 @@ Module Module1
 
     End Sub
 
-    'Txn No. (19)
     Friend Sub SaveToBatchAllocations(ByRef dData As Scripting.Dictionary, ByRef cRate As Decimal)
     End Sub
 
 
-    'Txn No. (8)
     Friend Function SaveToBillAllocation(ByRef BillDetails() As SubDetails, Optional ByRef iCurIndex As Decimal = 0, Optional ByRef dData As Scripting.Dictionary = Nothing) As Integer
 
     End Function
-    'Txn No. (29)
     Friend Sub SaveToTaxBillAllocation(ByVal VoucherDate As Date, ByRef BillDetails() As SubDetails, Optional ByRef iCurIndex As Decimal = 0, Optional ByRef dData As Scripting.Dictionary = Nothing)
 
     End Sub
 
-    'Txn(11)
     Friend Function SaveToExciseAllocation(ByVal ExciseDetails() As SubDetails, Optional ByVal iCurIndex As Decimal = 0, Optional ByVal dData As Scripting.Dictionary = Nothing) As Integer
     End Function
 
-    'Txn(57)
     Friend Sub SaveToExciseDutyAllocation(ByVal VoucherDate As Date, ByVal ExciseDetails() As SubDetails, Optional ByVal iCurIndex As Decimal = 0, Optional ByVal dData As Scripting.Dictionary = Nothing)
     End Sub
     ''' <summary>
@@ -546,7 +538,6 @@ Module Module1
 
     End Function
 
-    'Txn No.(21)
     Friend Sub StoreToVoucherClass(ByVal lVoucherTypeID As Integer, ByRef VoucherClassList1() As VoucherClassList)
     End Sub
 
@@ -645,12 +636,11 @@ Module Module1
 
 #Region " Items "
 
-    'TxtNo.(18)
     Friend Sub SaveComponentList(ByRef sTableName As String, ByRef ComponentList1() As ComponentList, ByVal lItemID As Integer)
 
     End Sub
 
-    'TxtNo.(22),has to be called after Stockitems are saved
+    'Has to be called after Stockitems are saved
     Friend Sub SaveDefaultLedgerForStockItem(ByRef lStockItemId As Integer, ByRef SalesPurchaseList1() As SalesPurchaseList)
 
     End Sub
@@ -671,7 +661,6 @@ Module Module1
 
     End Sub
 
-    'TxtNo.(23)
     Friend Sub SavePriceList(ByVal lStockItemId As Integer, ByVal PriceList1() As PriceList)
 
     End Sub
@@ -680,15 +669,12 @@ Module Module1
 
     End Function
 
-    'TxtNo.(24)
     Friend Sub SavePriceListDetails(ByRef lPriceListId As Integer, ByRef PriceDtlList1() As PriceListDetails, Optional ByVal unit As UnitRatio = Nothing)
     End Sub
 
-    'TxtNo.(26)
     Friend Sub SaveStockItemValueList(ByRef tValList1() As tValList, ByVal iId As Integer)
     End Sub
 
-    'TxtNo.(27)
     Friend Sub SaveAliasName(ByVal sTableName As String, ByVal sAliasName() As String, ByVal iId As Integer, Optional ByRef bPartNo As Boolean = False)
 
     End Sub
