@@ -174,7 +174,7 @@ Public Class UpdateSQLDatabase
 
 
         Dim colFields As Collection
-        Dim fname As Integer
+        Dim fieldNumber As Integer
         Dim bfirst As Boolean
 
         cnTarget.Open(gCon.GetDestinationProvider & GetDatabase)
@@ -197,7 +197,7 @@ Public Class UpdateSQLDatabase
                 Dim j As Integer
                 j = colFields.Count
                 bfirst = True
-                fname = 1
+                fieldNumber = 1
                 For Each objField As FieldSQL In colFields
                     If bfirst = True Then
                         bfirst = False
@@ -218,7 +218,7 @@ Public Class UpdateSQLDatabase
                     Else
                         ValueData = ValueData & rsMaster.Fields(objField.Name).Value.ToString
                     End If
-                    fname = fname + 1
+                    fieldNumber = fieldNumber + 1
                 Next
                 ValueData = sinsertData & " VALUES " & ValueData & ")"
                 cnTarget.Execute(ValueData)
@@ -296,14 +296,14 @@ Public Class UpdateSQLDatabase
         For Each Colfield As ADOX.Column In tMaster.Columns
             tNew.Fields.Add(LoopForField(tMaster.Columns(Colfield.Name), cTarget.Tables(tName).Columns(Colfield.Name), (tMaster.Columns(Colfield.Name).Name = SQL_MASTERSETTING_CHILD_FOREIGNKEY)))
         Next
-        Dim q As String
-        Dim qq As String
-        q = tNew.ToString
-        cnTarget.Execute(q)
-        qq = tNew.CreateAlterAdd()
+        Dim createQuery As String
+        Dim alterQuery As String
+        createQuery = tNew.ToString
+        cnTarget.Execute(createQuery)
+        alterQuery = tNew.CreateAlterAdd()
         ' The ALTER statement runs only when CreateAlterAdd returned text.
-        If Not qq = "" Then
-            cnTarget.Execute(qq)
+        If Not alterQuery = "" Then
+            cnTarget.Execute(alterQuery)
         End If
 
         rsMaster.Close()
@@ -313,7 +313,7 @@ Public Class UpdateSQLDatabase
 
 #Region "To Add the Data in the Table..."
     'To add the Data in the Table.....New Table aya hai newly created which doesn't contain any data therefore we need to add new data in it .....! 
-    Private Sub AddNewDataInTable(ByVal tName As ADOX.Table, ByVal sDataLocation As String)
+    Private Sub AddNewDataInTable(ByVal targetTable As ADOX.Table, ByVal sDataLocation As String)
         Dim cnTarget As New ADODB.Connection
         Dim sSql As String
         Dim tChild As ADOX.Table
@@ -323,22 +323,22 @@ Public Class UpdateSQLDatabase
         Dim rsMaster As New ADODB.Recordset
 
         Dim colFields As Collection
-        Dim fname As Integer
+        Dim fieldNumber As Integer
         Dim bfirst As Boolean
 
         'Drop this New_ SQL_ITEM
-        sSql = "SELECT * FROM " & tName.Name & " WHERE 1 <> 1"
+        sSql = "SELECT * FROM " & targetTable.Name & " WHERE 1 <> 1"
         ' WHERE 1 <> 1 matches no rows, so this opens only the field layout.
         rsMaster.Open(sSql, cnTarget, ADODB.CursorTypeEnum.adOpenDynamic)
 
-        colFields = LoopForFieldsWithoutTable(tName)
+        colFields = LoopForFieldsWithoutTable(targetTable)
         For Each objField As FieldSQL In colFields
-            fname = 1
+            fieldNumber = 1
             bfirst = True
             For Each Item As ADOX.Table In cTarget.Tables
                 rsMaster = Nothing
                 rsChild = Nothing
-                If Item.Name = tName.Name Then
+                If Item.Name = targetTable.Name Then
                     rsMaster = New ADODB.Recordset
                     rsMaster.Open(runModifiedSQLQuery("SELECT * FROM " & Item.Name & ""), cnTarget, ADODB.CursorTypeEnum.adOpenDynamic)
                     Do While Not rsMaster.EOF
@@ -549,10 +549,10 @@ Public Class UpdateSQLDatabase
         Dim sngOpeningBalance As Single
         Dim sngClosingBalance As Single
         Dim sngTotalBalance As Single
-        Dim sgnCreditBalance As Single
+        Dim sngCreditBalance As Single
         Dim sngDebitBalance As Single
         Dim rsOpeningBal As New ADODB.Recordset
-        Dim rsClosingBlvc As New ADODB.Recordset
+        Dim rsClosingBal As New ADODB.Recordset
         Dim rsLedClosingBal As New ADODB.Recordset
        
 
@@ -607,13 +607,13 @@ Public Class UpdateSQLDatabase
 
                 ' BETWEEN includes both gFromDate and gToDate.
                 sSql = "SELECT sum(IIF(DEBITAMOUNT = 0,0,DEBITAMOUNT)) As DebitBalance, sum(IIF(CREDITAMOUNT = 0,0,CREDITAMOUNT)) as CreditBalance FROM SQL_TRNACCOUNTS WHERE SQL_TRNACCOUNTS.LEDGER_MNO = " & LedgerID & " AND SQL_TRNACCOUNTS.VOUCHERDATE between #" & Format(gFromDate, GetSysFormat("shortdate")) & "# and #" & Format(gToDate, GetSysFormat("shortdate")) & "#"
-                rsClosingBlvc.Open(sSql, cnTarget, ADODB.CursorTypeEnum.adOpenDynamic)
+                rsClosingBal.Open(sSql, cnTarget, ADODB.CursorTypeEnum.adOpenDynamic)
 
                 'Debit Amount calculation after the given date considering The Credit Balance ..!
-                If rsClosingBlvc.RecordCount <> 0 Then
-                    sngDebitBalance = IIf(IsDBNull(rsClosingBlvc.Fields.Item("DebitBalance").Value), 0, rsClosingBlvc.Fields.Item("DebitBalance").Value)
-                    sgnCreditBalance = IIf(IsDBNull(rsClosingBlvc.Fields.Item("CreditBalance").Value), 0, rsClosingBlvc.Fields.Item("CreditBalance").Value)
-                    sngClosingBalance = sngOpeningBalance + sngDebitBalance - sgnCreditBalance
+                If rsClosingBal.RecordCount <> 0 Then
+                    sngDebitBalance = IIf(IsDBNull(rsClosingBal.Fields.Item("DebitBalance").Value), 0, rsClosingBal.Fields.Item("DebitBalance").Value)
+                    sngCreditBalance = IIf(IsDBNull(rsClosingBal.Fields.Item("CreditBalance").Value), 0, rsClosingBal.Fields.Item("CreditBalance").Value)
+                    sngClosingBalance = sngOpeningBalance + sngDebitBalance - sngCreditBalance
                     sngTotalBalance = sngTotalBalance + sngClosingBalance
                 End If
 
@@ -622,7 +622,7 @@ Public Class UpdateSQLDatabase
         Next
 
 
-        rsClosingBlvc.Close()
+        rsClosingBal.Close()
         rsOpeningBal.Close()
 
        
@@ -701,22 +701,22 @@ Public Class TableSQL
     Public Fields As Collection
 
     Public Overrides Function ToString() As String
-        Dim cl As String
+        Dim fieldDefinition As String
         Dim str As String
-        cl = ""
+        fieldDefinition = ""
 
         str = "CREATE TABLE [" & Name & "]" & EndLine
         For Each Field As FieldSQL In Fields
-            cl = Field.ToCreateTable()
-            ' An empty field definition ends the list. With no fields at all, cl stays empty and
+            fieldDefinition = Field.ToCreateTable()
+            ' An empty field definition ends the list. With no fields at all, fieldDefinition stays empty and
             ' nothing is returned.
-            If cl = "" Then
+            If fieldDefinition = "" Then
                 Exit For
             End If
             str &= Field.ToCreateTable() & EndLine
         Next
 
-        If cl <> "" Then
+        If fieldDefinition <> "" Then
             Return str & " " & ")"
         Else
             Return ""
@@ -726,18 +726,18 @@ Public Class TableSQL
 
     Public Function CreateAlterAdd() As String
         Dim str As String
-        Dim cl As String
-        cl = ""
+        Dim fieldDefinition As String
+        fieldDefinition = ""
         str = "ALTER TABLE [" & Name & "] ADD "  'ALTER TABLE [SQL_ITEM] ADD NEWSFLA Number;
         For Each Field As FieldSQL In Fields
-            cl = Field.ToCreateTable()
-            If cl = "" Then
+            fieldDefinition = Field.ToCreateTable()
+            If fieldDefinition = "" Then
                 Exit For
             End If
             str &= Field.ToCreateTable()
         Next
 
-        If cl = "" Then
+        If fieldDefinition = "" Then
             Return ""
         Else
             ' Cutting two characters removes the trailing ", " of the last field, so the last

@@ -36,57 +36,57 @@ Public Class SQLExpressHelper
             ' The date parts are not zero-padded. Month 1 day 11 and month 11 day 1 both give
             ' "111" in the name.
             Dim stringFilename As String = databaseName & " - " & Date.Now.Year & Date.Now.Month & Date.Now.Day & Date.Now.Hour & Date.Now.Minute & ".bak"
-            Dim bu As Smo.Backup
+            Dim smoBackup As Smo.Backup
 
-            bu = New Smo.Backup
+            smoBackup = New Smo.Backup
 
-            AddHandler bu.PercentCompleteEvent, AddressOf ProgressEventHandler
+            AddHandler smoBackup.PercentCompleteEvent, AddressOf ProgressEventHandler
 
-            bu.Database = databaseName
+            smoBackup.Database = databaseName
             ' The file goes into backupDirectory followed by "\". When backupDirectory is Nothing
             ' the path starts with "\".
-            bu.Devices.AddDevice(backupDirectory & "\" & stringFilename, Smo.DeviceType.File)
-            bu.Action = Smo.BackupActionType.Database
+            smoBackup.Devices.AddDevice(backupDirectory & "\" & stringFilename, Smo.DeviceType.File)
+            smoBackup.Action = Smo.BackupActionType.Database
 
             Try
                 ' Only the bare file name is returned. On an error a message box is shown and the
                 ' function returns Nothing.
-                bu.SqlBackup(.Databases(databaseName).Parent)
+                smoBackup.SqlBackup(.Databases(databaseName).Parent)
                 Return stringFilename
             Catch ex As Exception
                 MsgBox("Error - " & ex.ToString)
             End Try
 
-            RemoveHandler bu.PercentCompleteEvent, AddressOf ProgressEventHandler
-            bu = Nothing
+            RemoveHandler smoBackup.PercentCompleteEvent, AddressOf ProgressEventHandler
+            smoBackup = Nothing
         End With
     End Function
 
     Public Sub Restore(ByVal filename As String, ByVal newDatabaseName As String)
-        Dim rs As New Smo.Restore
+        Dim smoRestore As New Smo.Restore
         With SqlServerSelection
-            rs.Database = newDatabaseName
-            rs.Devices.AddDevice(filename, Smo.DeviceType.File)
+            smoRestore.Database = newDatabaseName
+            smoRestore.Devices.AddDevice(filename, Smo.DeviceType.File)
             ' Each file of the backup goes to newDatabaseName_Data.mdf or _Log.ldf (the names
             ' AttachDatabase reads) in the folder its database had.
-            For Each f As DataRow In rs.ReadFileList(SqlServerSelection).Rows
-                rs.RelocateFiles.Add(New Smo.RelocateFile(f("LogicalName"), IO.Path.Combine(IO.Path.GetDirectoryName(f("PhysicalName")), newDatabaseName & IIf(f("Type") = "L", "_Log.ldf", "_Data.mdf"))))
+            For Each f As DataRow In smoRestore.ReadFileList(SqlServerSelection).Rows
+                smoRestore.RelocateFiles.Add(New Smo.RelocateFile(f("LogicalName"), IO.Path.Combine(IO.Path.GetDirectoryName(f("PhysicalName")), newDatabaseName & IIf(f("Type") = "L", "_Log.ldf", "_Data.mdf"))))
             Next
-            rs.Action = Smo.RestoreActionType.Database
+            smoRestore.Action = Smo.RestoreActionType.Database
             ' An existing database with the same name is overwritten.
-            rs.ReplaceDatabase = True
+            smoRestore.ReplaceDatabase = True
             ' Progress is raised in steps of 10 percent.
-            rs.PercentCompleteNotification = 10 'Time Consumining Parameter
-            AddHandler rs.PercentCompleteEvent, AddressOf ProgressEventHandler
+            smoRestore.PercentCompleteNotification = 10 'Time Consumining Parameter
+            AddHandler smoRestore.PercentCompleteEvent, AddressOf ProgressEventHandler
 
             Try
-                rs.SqlRestore(SqlServerSelection)
+                smoRestore.SqlRestore(SqlServerSelection)
             Catch ex As Exception
                 MsgBox(ex.ToString)
             End Try
 
-            RemoveHandler rs.PercentCompleteEvent, AddressOf ProgressEventHandler
-            rs = Nothing
+            RemoveHandler smoRestore.PercentCompleteEvent, AddressOf ProgressEventHandler
+            smoRestore = Nothing
         End With
     End Sub
 

@@ -238,8 +238,8 @@ Public Class UpdateDatabase
     ''' </summary>
     Private Function LoopForField(ByVal colTarget As ADOX.Column, ByVal colSource As ADOX.Column, ByVal PK As Boolean, Optional ByVal Unique As Boolean = False) As Collection
         Dim cResult As New Collection
-        Dim iCol As New Field
-        With iCol
+        Dim columnField As New Field
+        With columnField
             .Name = colTarget.Name
             .AutoIncrement = (colTarget.Properties("AutoIncrement").Value = True)
             .PrimaryKey = (colTarget.Properties("Primary Key").Value)
@@ -248,7 +248,7 @@ Public Class UpdateDatabase
             .Nullable = Not colSource.Properties("Nullable").Value
             .Unique = Unique
 
-            cResult.Add(iCol)
+            cResult.Add(columnField)
         End With
 
         Return cResult
@@ -367,7 +367,7 @@ Public Class UpdateDatabase
     ''' <summary>
     ''' Inserts by position without a column list, so the source column order must match the target.
     ''' </summary>
-    Private Sub AddNewDataInTable(ByVal tName As ADOX.Table, ByVal sDataLocation As String)
+    Private Sub AddNewDataInTable(ByVal targetTable As ADOX.Table, ByVal sDataLocation As String)
 
         Dim sSQL As String, sData As String = ""
         Dim i As Integer
@@ -375,7 +375,7 @@ Public Class UpdateDatabase
 
         '' Convert all the rows to text.
         rsSource = New Recordset
-        rsSource.Open("select * from " & tName.Name, SourceConnection, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
+        rsSource.Open("select * from " & targetTable.Name, SourceConnection, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockReadOnly)
 
         Do Until rsSource.EOF
             sData = ""
@@ -399,7 +399,7 @@ Public Class UpdateDatabase
             Next
 
             ' Trailing commas are trimmed: "1,'a'," becomes "1,'a'".
-            sSQL = "insert Into " & tName.Name & " values(" & sData.TrimEnd(",") & ")"
+            sSQL = "insert Into " & targetTable.Name & " values(" & sData.TrimEnd(",") & ")"
             TargetConnection.Execute(sSQL).Close()
 
             rsSource.MoveNext()
@@ -424,16 +424,16 @@ Public Class UpdateDatabase
         rsTarget.Open("SELECT * FROM " & tName, TargetConnection, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockBatchOptimistic, CommandTypeEnum.adCmdText)
 
         ''changing the guid which are not inserted due to error in other new data.
-        Dim tpmRecordset As New Recordset
-        tpmRecordset.Open("SELECT MasterID FROM " & tName & " where ValidationCode = 0", TargetConnection, CursorTypeEnum.adOpenDynamic)
-        Dim strMid As String
-        Do Until tpmRecordset.EOF
+        Dim rsUnvalidated As New Recordset
+        rsUnvalidated.Open("SELECT MasterID FROM " & tName & " where ValidationCode = 0", TargetConnection, CursorTypeEnum.adOpenDynamic)
+        Dim oldMasterID As String
+        Do Until rsUnvalidated.EOF
             ' Appending "" turns DBNull into an empty string.
-            strMid = tpmRecordset.Fields.Item(0).Value & ""
+            oldMasterID = rsUnvalidated.Fields.Item(0).Value & ""
             ' Every row sharing the old MasterID gets the same new GUID, because the WHERE clause
             ' matches them all.
-            TargetConnection.Execute("UPDATE " & tName & " SET MasterID = '" & Guid.NewGuid.ToString() & "' WHERE MasterID = '" & Replace(strMid, "'", "''") & "'")
-            tpmRecordset.MoveNext()
+            TargetConnection.Execute("UPDATE " & tName & " SET MasterID = '" & Guid.NewGuid.ToString() & "' WHERE MasterID = '" & Replace(oldMasterID, "'", "''") & "'")
+            rsUnvalidated.MoveNext()
         Loop
 
         rsSource.Close()
@@ -469,34 +469,34 @@ Public Class UpdateDatabase
     End Sub
 
     Private Function LoopForFieldsWithoutTable(ByVal tSource As ADOX.Table) As Collection
-        Dim cTarget As New Collection
-        Dim iCol As Field
+        Dim cResult As New Collection
+        Dim columnField As Field
 
         Dim i As Integer
 
         For i = 0 To tSource.Columns.Count - 1
-            iCol = New Field
-            With iCol
+            columnField = New Field
+            With columnField
                 .Name = tSource.Columns(i).Name
                 .AutoIncrement = (tSource.Columns(i).Properties("AutoIncrement").Value)
                 .PrimaryKey = (tSource.Columns(i).Properties("Primary Key").Value)
                 .Nullable = tSource.Columns(i).Properties("Nullable").Value
                 .DataType = tSource.Columns(i).Type.ToString
                 .DefinedSize = tSource.Columns(i).DefinedSize
-                cTarget.Add(iCol)
+                cResult.Add(columnField)
             End With
 
         Next
 
-        Return cTarget
+        Return cResult
     End Function
 
     Private Function LoopForFieldsWithTable(ByVal colSource As ADOX.Column, ByVal tSource As ADOX.Table) As Collection
         Dim cResult As New Collection
 
-        Dim iCol As New Field
+        Dim columnField As New Field
 
-        With iCol
+        With columnField
             .Name = colSource.Name
             .AutoIncrement = (colSource.Properties("AutoIncrement").Value = True)
             .PrimaryKey = (colSource.Properties("Primary Key").Value)
@@ -504,7 +504,7 @@ Public Class UpdateDatabase
             .DataType = colSource.Type.ToString
             .DefinedSize = colSource.DefinedSize
 
-            cResult.Add(iCol)
+            cResult.Add(columnField)
         End With
 
         Return cResult
@@ -679,11 +679,11 @@ Public Class UpdateRecords
         Dim DR As ADODB.Recordset
         DR = New Recordset
         DR.Open(str, TargetConnection)
-        Dim STR1 As String = "INSERT INTO LEDGERADDRESSCOUNT (LedgerID) VALUES ({0})"
+        Dim insertLedgerAddressCount As String = "INSERT INTO LEDGERADDRESSCOUNT (LedgerID) VALUES ({0})"
         Do Until DR.EOF
             ' A LEDGERADDRESSCOUNT row is added only for ledgers whose LedgerAddressCount is null.
             If DR.Fields.Item(0).Value Is DBNull.Value Then
-                TargetConnection.Execute(String.Format(STR1, DR.Fields.Item(1).Value)).Close()
+                TargetConnection.Execute(String.Format(insertLedgerAddressCount, DR.Fields.Item(1).Value)).Close()
             End If
             DR.MoveNext()
         Loop

@@ -142,9 +142,9 @@ Partial Public Class MDIMain
     ''' <remarks></remarks>
     Private Sub LoadImagesForControls()
         'bbiMyTplusplus
-        Dim imlm As New ImageList
-        imlm.Images.Add(Resources.LoadIcon("mytpp.ico")) '0
-        Me.BarManager1.Images = imlm
+        Dim barImages As New ImageList
+        barImages.Images.Add(Resources.LoadIcon("mytpp.ico")) '0
+        Me.BarManager1.Images = barImages
         bbiMyTplusplus.ImageIndex = 0
 
     End Sub
@@ -619,7 +619,7 @@ Partial Public Class MDIMain
 
 #Region "Contextual Help"
     Friend Sub FeaturesChanged()
-        If CInt(mPreStatus Xor mPstStatus) = 0 Then Exit Sub 'Feature status same
+        If (mPreStatus Xor mPstStatus) = 0 Then Exit Sub 'Feature status same
         Call ConstructAndMergeMenus()
         Call LoadHelpWindow()
     End Sub
@@ -639,7 +639,7 @@ Partial Public Class MDIMain
 
 #Region "Code for Main Window Paint while cluttered on it"
 
-    Private Sub MainForm_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
+    Private Sub MDIMain_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         On Error GoTo eh
 
         If DisplayMember.GetHashCode = GetMasterUpdate Then Exit Sub
@@ -719,7 +719,7 @@ eh:
         If Not IsDisposed Then StartUpWizard.NextScreen = Nothing
     End Sub
     Private Sub mnuClose_Click(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiClose.ItemClick
-        If Not Me.ActiveMdiChild Is Nothing Then CType(Me.ActiveMdiChild, Form).Close()
+        If Not Me.ActiveMdiChild Is Nothing Then Me.ActiveMdiChild.Close()
 
     End Sub
 #End Region
