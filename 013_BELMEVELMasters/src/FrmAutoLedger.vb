@@ -128,9 +128,8 @@ Public Class FrmAutoLedger
     End Sub
 
     Private Sub tlAccounts_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tlAccounts.KeyDown
-        ' 32 is the Space key. KeyData includes modifiers, so Shift+Space or Ctrl+Space does not
-        ' toggle.
-        If e.KeyData = 32 AndAlso tlAccounts.FocusedNode IsNot Nothing Then
+        ' KeyData includes modifiers, so Shift+Space or Ctrl+Space does not toggle.
+        If e.KeyData = Keys.Space AndAlso tlAccounts.FocusedNode IsNot Nothing Then
             SetCheckedNode(tlAccounts.FocusedNode)
         End If
     End Sub

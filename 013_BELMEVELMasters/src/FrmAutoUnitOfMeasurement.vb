@@ -109,8 +109,8 @@ Public Class FrmAutoUnitOfMeasurement
     End Sub
 
     Private Sub tlAccounts_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tlAccounts.KeyDown
-        ' Key code 32 is Space with no modifiers.
-        If e.KeyData = 32 AndAlso tlAccounts.FocusedNode IsNot Nothing Then
+        ' Space with no modifiers.
+        If e.KeyData = Keys.Space AndAlso tlAccounts.FocusedNode IsNot Nothing Then
             SetCheckedNode(tlAccounts.FocusedNode)
         End If
     End Sub
