@@ -178,8 +178,7 @@ Public Class StockItemDefaultLedgerList
     'Desc : Check all business rules and returns True in case of no Error
     '********************************************************************************
     Private Function InternalIsValid() As Boolean
-        Dim bIsValid As Boolean = True
-        Return bIsValid
+        Return True
     End Function
     '******************************************************************************************
     'Name : InternalSave

@@ -103,8 +103,7 @@ Public Class StockItemExciseManufacturingDetail
     'Desc : Check all business rules and returns True in case of no Error
     '********************************************************************************
     Private Function InternalIsValid() As Boolean
-        Dim bIsValid As Boolean = True
-        Return bIsValid
+        Return True
     End Function
     '******************************************************************************************
     'Name : InternalSave

@@ -130,8 +130,7 @@ Public Class StockItemPriceList
 #End Region
 #Region "Methods"
     Private Function InternalIsValid() As Boolean
-        Dim bIsValid As Boolean = True
-        Return bIsValid
+        Return True
     End Function
     '*************************************************************************
     'Name : InternalSave
@@ -297,8 +296,7 @@ Public Class StockItemPriceListDetail
 #End Region
 #Region "Methods"
     Private Function InternalIsValid() As Boolean
-        Dim bIsValid As Boolean = True
-        Return bIsValid
+        Return True
     End Function
     '*************************************************************************
     'Name : InternalSave

@@ -113,8 +113,7 @@ Public Class StockItemSubstitute
     'Desc : Check all business rules and returns True in case of no Error
     '********************************************************************************
     Private Function InternalIsValid() As Boolean
-        Dim bIsValid As Boolean = True
-        Return bIsValid
+        Return True
     End Function
     '******************************************************************************************
     'Name : InternalSave
