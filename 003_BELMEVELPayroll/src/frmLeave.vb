@@ -2,11 +2,11 @@ Imports System.ComponentModel
 
 ''' <summary>
 ''' Leave type master. Shows the record picked in cmbUnderView and writes the form's values back to
-''' it. Each operation works on its own ILeave; field l is only ever reset to a blank one.
+''' it. Each operation works on its own ILeave; field blankLeave is only ever reset to a blank one.
 ''' </summary>
 Friend Class frmLeave : Inherits MasterBaseNew : Implements IDataEntry, IWindowID, IMultiUserSecurity
     Private view As ILeaveView
-    Private l As ILeave
+    Private blankLeave As ILeave
 
 
 #Region "Windows Controls "
@@ -94,12 +94,12 @@ Friend Class frmLeave : Inherits MasterBaseNew : Implements IDataEntry, IWindowI
     End Sub
 
     Private Sub EmptyFill()
-        l = TCModel.CreateClass(GetType(ILeave))
-        l.ID = 0
+        blankLeave = TCModel.CreateClass(GetType(ILeave))
+        blankLeave.ID = 0
     End Sub
 
     ''' <summary>
-    ''' The local l hides field l, so the field is untouched until EmptyFill runs at the end. If
+    ''' The local l is separate from field blankLeave, so the field is untouched until EmptyFill runs at the end. If
     ''' Fetch reports errors, the controls keep whatever they showed before.
     ''' </summary>
     Private Sub RetrieveData()
