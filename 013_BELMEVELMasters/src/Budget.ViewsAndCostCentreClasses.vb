@@ -104,9 +104,7 @@ Imports BELMEVEL.Interface.Common
     ''' Returns the same fixed header text whatever the view holds.
     ''' </summary>
     Public Function GetXML() As String
-        Dim resultstring As String
-        resultstring = "Master Type=""BUD-"" Master RemoteID=""?"" Master Name=""?"""
-        Return resultstring
+        Return "Master Type=""BUD-"" Master RemoteID=""?"" Master Name=""?"""
     End Function
 
 #End Region
@@ -218,11 +216,9 @@ End Class
 	End Function
 
     Public Overrides Function GetXML() As String
-        Dim resultstring As String
         ' For example, BudgetID 7 with Name "Q1" gives "<BUD-7>Q1</BUD-7>". Name is inserted
         ' unchanged.
-        resultstring = "<BUD-" + Me.BudgetID.ToString + ">" + Me.Name + "</BUD-" + Me.BudgetID.ToString + ">"
-        Return resultstring
+        Return "<BUD-" + Me.BudgetID.ToString + ">" + Me.Name + "</BUD-" + Me.BudgetID.ToString + ">"
     End Function
 
 	Public Function CreateBudgetCostCentre() As IBudgetCostCentre Implements BELMEVEL.IBudgetPeriod.CreateBudgetCostCentre
@@ -761,10 +757,7 @@ End Class
 #Region "GETXML Method"
 
     Public Overrides Function GetXML() As String
-        Dim resultstring As String = ""
-
-
-        Return resultstring
+        Return ""
 
     End Function
 
@@ -909,12 +902,8 @@ End Class
 #Region "GETXML method"
 
     Public Function GetXML() As String
-        Dim resultstring As String
-
         ' Fixed header text, independent of the rows in the view.
-        resultstring = "Master Type=""CCL"" Master RemoteID=""?"" Master Name=""?"""
-
-        Return resultstring
+        Return "Master Type=""CCL"" Master RemoteID=""?"" Master Name=""?"""
     End Function
 
 #End Region

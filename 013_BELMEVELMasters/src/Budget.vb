@@ -222,9 +222,7 @@
 
     Private Function CheckDuplicateDateRange() As Boolean
 
-        Dim bRet As Boolean = False
-
-        Return bRet
+        Return False
 
     End Function
 

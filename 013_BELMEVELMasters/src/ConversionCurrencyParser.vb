@@ -24,12 +24,10 @@ Public Class ConversionCurrencyParser
 #End Region
 
     Private Function GetPattern() As String
-        Dim mPattern As String
         ' There are no separators, and every part is optional or can match empty text, so Match
         ' always succeeds, at position 0 if need be. For "USD 100", Symbol1 is "USD" and Value1 is
         ' empty because the space stops it.
-        mPattern = _Slash & _Symbol1 & _Value1 & _Symbol2 & _Value2
-        Return mPattern
+        Return _Slash & _Symbol1 & _Value1 & _Symbol2 & _Value2
     End Function
 
     ''' <summary>
@@ -286,11 +284,7 @@ Public Class ConversionCurrencyParser
 #End Region
 
     Private Function GetAllCurrency() As DataTable
-        Dim dt As DataTable
-
-        dt = GetDataTable("SELECT * FROM tblCurrency ORDER BY SortOrder ASC")
-
-        Return dt
+        Return GetDataTable("SELECT * FROM tblCurrency ORDER BY SortOrder ASC")
     End Function
 
     ''' <summary>

@@ -24,9 +24,7 @@ Public Class ConversionCurrencyParser2
 #End Region
 
     Private Function GetPattern() As String
-        Dim mPattern As String
-        mPattern = _Slash & _Symbol1 & _Value1 & _Symbol2 & _Value2
-        Return mPattern
+        Return _Slash & _Symbol1 & _Value1 & _Symbol2 & _Value2
     End Function
 
     Public Sub New(ByVal Str As String, ByVal CurrencyName As String, ByVal IsSuffix As Boolean)

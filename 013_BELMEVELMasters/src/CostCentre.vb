@@ -397,10 +397,8 @@ End Class
     ''' Looks the name up in the view's CostCentreName column.
     ''' </summary>
     Public Function GetCostCentreByName(ByVal name As String) As ICostCentre Implements ICostCentreView.GetCostCentreByName
-        Dim costCentre As ICostCentre
         Dim rows() As DataRow = DataTable.Select("CostCentreName = '" & name.Replace("'", "''") & "'")
-        costCentre = CType(GetEntity(If(rows.Length > 0, rows(0), Nothing)), ICostCentre)
-        Return costCentre
+        Return CType(GetEntity(If(rows.Length > 0, rows(0), Nothing)), ICostCentre)
     End Function
 
 

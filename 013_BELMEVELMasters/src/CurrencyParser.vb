@@ -48,9 +48,7 @@ Public Class CurrencyParser
     Private disposedValue As Boolean
 
     Private Function GetPattern() As String
-        Dim mPattern As String
-        mPattern = _Separator & _Slash & _Equals & _AtTheRate & _Separator & _Symbol1 & _Separator & _Value1 & _Separator & _Symbol2 & _Separator & _Value2 & _Separator & _Symbol3 & _Separator & _Value3 & _Separator & _Symbol4 & _Separator & _Value4
-        Return mPattern
+        Return _Separator & _Slash & _Equals & _AtTheRate & _Separator & _Symbol1 & _Separator & _Value1 & _Separator & _Symbol2 & _Separator & _Value2 & _Separator & _Symbol3 & _Separator & _Value3 & _Separator & _Symbol4 & _Separator & _Value4
     End Function
 
     ''' <summary>
@@ -575,9 +573,7 @@ Public Class CurrencyParser
 #End Region
 
     Private Function GetAllCurrency() As DataTable
-        Dim dt As DataTable
-        dt = GetDataTable("SELECT * FROM tblCurrency ORDER BY SortOrder ASC")
-        Return dt
+        Return GetDataTable("SELECT * FROM tblCurrency ORDER BY SortOrder ASC")
     End Function
 
     ''' <summary>
@@ -617,11 +613,9 @@ Public Class CurrencyParser
     'and forex conversions.incubation class
     Private Function GetCurrencyExchangeRateOLD(ByVal dtExchageDate As DateTime, ByVal type As eTypeOfCurrencyRate) As DataTable
         Dim sql As String
-        Dim dt As DataTable
         sql = "SELECT * FROM tblCurrencyExchangeRate WHERE Exchange_Date = '" & dtExchageDate & "' AND OFC_ID=" & objclsUser.GetobjOfficial.OfficeID & _
               " AND Type_Of_Rate=" & CType(type, Integer)
-        dt = GetDataTable(sql)
-        Return dt
+        Return GetDataTable(sql)
     End Function
     Private Function GetCurrencyExchangeRate(ByVal dtExchageDate As DateTime, ByVal type As eTypeOfCurrencyRate) As Decimal
         Dim sCurrencyId As String

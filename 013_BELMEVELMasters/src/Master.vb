@@ -1600,12 +1600,10 @@ Public Class ExportToExcel
     Private Function GetLedgerDatatable() As DataTable
         Dim SqlStmt As New Text.StringBuilder
         Try
-            Dim dt As DataTable
             ' The column alias is enclosed in single quotes, so Common.UserSQLConstants.NAME
             ' must not itself contain a single quote.
             SqlStmt.Append("select s.Lm_Name as '" & Common.UserSQLConstants.NAME & "', g.Name as 'Group', NULL as 'Bank', l.CreditAccCode as 'Account Code', l.CreditAccholder as 'Account Holder', l.CreditAccName as 'Account Name', l.IFSCode as 'IFS Code', l.Narration as 'Narration', g.Name as 'Under', l.BalanceType as 'Balance Type', l.OpeningBalance as 'Opening Balance', l.MajorOBEDate as 'Opening Date' from S_MST_LEDGER s join LEDGER l on l.ID = s.MNUMBER left join [Group] g on g.GroupID = l.ParentID ")
-            dt = CompanyConnect.getDataTable(SqlStmt.ToString)
-            Return dt
+            Return CompanyConnect.getDataTable(SqlStmt.ToString)
         Catch ex As Exception
             ' A bare Throw rethrows the exception with its original stack trace intact.
             Throw

@@ -193,9 +193,7 @@ Imports belmevel.Inventory
 
 #Region "Overrides for XML"
 	Public Overrides Function LoadXML(ByVal xml As String) As Boolean
-		Dim retValue As Boolean
-		retValue = MyBase.LoadXML(xml)
-		Return retValue
+		Return MyBase.LoadXML(xml)
 	End Function
 	Public Overrides Function GetXML() As String
            Return MyBase.GetXml

@@ -133,9 +133,7 @@ Imports belmevel.BELMEVELDebug
            Return MyBase.GetXml
 	End Function
 	Public Overrides Function LoadXML(ByVal xml As String) As Boolean
-		Dim retValue As Boolean
-		retValue = MyBase.LoadXML(xml)
-		Return retValue
+		Return MyBase.LoadXML(xml)
 	End Function
 #End Region 'Overrides for XML
 

@@ -214,14 +214,10 @@ Imports belmevel.Accounting
        End Sub
 
        Public Overrides Function GetXML() As String
-           Dim xml As String
-           xml = MyBase.GetXml
-           Return xml
+           Return MyBase.GetXml
        End Function
        Public Overrides Function LoadXML(ByVal xml As String) As Boolean
-           Dim retValue As Boolean
-           retValue = MyBase.LoadXML(xml)
-           Return retValue
+           Return MyBase.LoadXML(xml)
        End Function
        Private Sub HasPermissionToSave()
            CheckPermission(UserAction.Save)

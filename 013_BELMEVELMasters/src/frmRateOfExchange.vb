@@ -318,7 +318,6 @@ Partial Public Class frmRateOfExchange : Inherits MasterBaseNew : Implements IDa
 
 #Region "Old SQL"
   <Obsolete()> Private Function GetFillSQL_OLD(ByVal ExDate As Date) As String
-    Dim strSQL_FINAL As String
     Dim strSQL_FrontPart As String
     Dim strSQL_MidPart As String
 
@@ -326,36 +325,27 @@ Partial Public Class frmRateOfExchange : Inherits MasterBaseNew : Implements IDa
     strSQL_FrontPart = "SELECT" & vbCrLf & "          tblStatutoryCurrency.pkCurID," & vbCrLf & "          tblStatutoryCurrency.CurrencySymbol," & vbCrLf & "          tblCurrencySymbol.Currency_Symbol," & vbCrLf & "          tblCurrencySymbol.Currency_Formal," & vbCrLf & "          tblStatutoryCurrency.Exchange_Rate," & vbCrLf & "          tblCurrencyFormat.NEGATIVE_CURR_SYM_POS," & vbCrLf & "          tblCurrencyFormat.NO_SYM_PRECEDES," & vbCrLf & "          tblCurrencyFormat.NO_NEG_SIGN_POS," & vbCrLf & "          tblCurrencyFormat.THOUSAND_SEPARATOR," & vbCrLf & "          tblCurrencyFormat.DECIMAL_PLACES," & vbCrLf & "          tblStatutoryCurrency.From," & vbCrLf & "          tblStatutoryCurrency.Upto," & vbCrLf & "          IIf(-VaryCurr[pkCURId,'" & ExDate & "' ]<0,0,-VaryCurr[pkCURId,'" & ExDate & "' ])  AS LastSellCurrATE2 ," & vbCrLf & "          IIf(-VaryCurr[pkCURId,'" & ExDate & "' ]<0,tblStatutoryCurrency.Exchange_Rate,tblStatutoryCurrency.Exchange_Rate-VaryCurr[pkCURId,'" & ExDate & "' ])  AS NewSellCurrATE2 ," & vbCrLf & "          IIf(VaryCurr[pkCURId,'" & ExDate & "' ]<0,-VaryCurr[pkCURId,'" & ExDate & "' ],0)  AS LastBuyCurrATE2 ," & vbCrLf & "          IIf(VaryCurr[pkCURId,'" & ExDate & "' ]<0,NZero[tblStatutoryCurrency.Exchange_Rate+VaryCurr[pkCURId,'" & ExDate & "' ]],tblStatutoryCurrency.Exchange_Rate+VaryCurr[pkCURId,'" & ExDate & "' ])  AS NewBuyCurrATE2" & vbCrLf
     strSQL_MidPart = "FROM" & vbCrLf & "         tblCurrencyFormat," & vbCrLf & "         tblCurrencySymbol," & vbCrLf & "         tblStatutoryCurrency" & vbCrLf & "WHERE" & vbCrLf & "        (tblCurrencySymbol.pkSymbolID = tblCurrencyFormat.Fk_CurrSymbolID)" & vbCrLf & "AND     (tblCurrencyFormat.pkFormatID = tblStatutoryCurrency.CurrencySymbol)" & vbCrLf & "AND     VarCurr[pkCURId,'" & ExDate & "' ]" & vbCrLf
 
-    strSQL_FINAL = strSQL_FrontPart & strSQL_MidPart
-
-    Return strSQL_FINAL
+    Return strSQL_FrontPart & strSQL_MidPart
   End Function
   <Obsolete()> Private Function GetFillSQL_OLD1(ByVal ExDate As Date) As String
-    Dim strSQL_FINAL As String
     Dim strSQL_FrontPart As String
     Dim strSQL_MidPart As String
 
-    strSQL_FINAL = strSQL_FrontPart & strSQL_MidPart
-
-    Return strSQL_FINAL
+    Return strSQL_FrontPart & strSQL_MidPart
   End Function
 
   Private Function GetFillSQL_25Nov2006(ByVal ExDate As Date) As String
-    Dim strSQL_FINAL As String
     Dim strSQL_FrontPart As String
     Dim strSQL_MidPart As String
 
     strSQL_FrontPart = "SELECT" & vbCrLf & "          tblStatutoryCurrency.pkCurID," & vbCrLf & "          tblStatutoryCurrency.CurrencySymbol," & vbCrLf & "          tblCurrencySymbol.Currency_Symbol," & vbCrLf & "          tblCurrencySymbol.Currency_Formal," & vbCrLf & "          tblStatutoryCurrency.Exchange_Rate," & vbCrLf & "          tblCurrencyFormat.NEGATIVE_CURR_SYM_POS," & vbCrLf & "          tblCurrencyFormat.NO_SYM_PRECEDES," & vbCrLf & "          tblCurrencyFormat.NO_NEG_SIGN_POS," & vbCrLf & "          tblCurrencyFormat.THOUSAND_SEPARATOR," & vbCrLf & "          tblCurrencyFormat.DECIMAL_PLACES," & vbCrLf & "          tblStatutoryCurrency.From," & vbCrLf & "          tblStatutoryCurrency.Upto," & vbCrLf & "          IIf(-VaryCurr[pkCURId,'" & ExDate & "' ]<0,0,-VaryCurr[pkCURId,'" & ExDate & "' ])  AS LastSellCurrATE2 ," & vbCrLf & "          IIf(-VaryCurr[pkCURId,'" & ExDate & "' ]<0,tblStatutoryCurrency.Exchange_Rate,tblStatutoryCurrency.Exchange_Rate-VaryCurr[pkCURId,'" & ExDate & "' ])  AS NewSellCurrATE2 ," & vbCrLf & "          IIf(VaryCurr[pkCURId,'" & ExDate & "' ]<0,-VaryCurr[pkCURId,'" & ExDate & "' ],0)  AS LastBuyCurrATE2 ," & vbCrLf & "          IIf(VaryCurr[pkCURId,'" & ExDate & "' ]<0,NZero[tblStatutoryCurrency.Exchange_Rate+VaryCurr[pkCURId,'" & ExDate & "' ]],tblStatutoryCurrency.Exchange_Rate+VaryCurr[pkCURId,'" & ExDate & "' ])  AS NewBuyCurrATE2" & vbCrLf
     strSQL_MidPart = "FROM" & vbCrLf & "         tblCurrencyFormat," & vbCrLf & "         tblCurrencySymbol," & vbCrLf & "         tblStatutoryCurrency" & vbCrLf & "WHERE" & vbCrLf & "        (tblCurrencySymbol.pkSymbolID = tblCurrencyFormat.Fk_CurrSymbolID)" & vbCrLf & "AND     (tblCurrencyFormat.pkFormatID = tblStatutoryCurrency.CurrencySymbol)" & vbCrLf & "AND     VarCurr[pkCURId,'" & ExDate & "' ]" & vbCrLf
 
-    strSQL_FINAL = strSQL_FrontPart & strSQL_MidPart
-
-    Return strSQL_FINAL
+    Return strSQL_FrontPart & strSQL_MidPart
   End Function
 
 
   Private Function GetFillSQL(ByVal ExDate As Date) As String
-    Dim strSQL_FINAL As String
     Dim strSQL_FrontPart As String
     Dim strSQL_MidPart As String
 
@@ -367,9 +357,7 @@ Partial Public Class frmRateOfExchange : Inherits MasterBaseNew : Implements IDa
     strSQL_FrontPart = "SELECT" & vbCrLf & "          tblStatutoryCurrency.pkCurID," & vbCrLf & "          tblStatutoryCurrency.CurrencySymbol," & vbCrLf & "          tblCurrencySymbol.Currency_Symbol," & vbCrLf & "          tblCurrencySymbol.Currency_Formal," & vbCrLf & "          tblCurrencySymbol.ISOCode," & vbCrLf & "          tblStatutoryCurrency.Exchange_Rate," & vbCrLf & "          tblCurrencyFormat.NEGATIVE_CURR_SYM_POS," & vbCrLf & "          tblCurrencyFormat.NO_SYM_PRECEDES," & vbCrLf & "          tblCurrencyFormat.NO_NEG_SIGN_POS," & vbCrLf & "          tblCurrencyFormat.THOUSAND_SEPARATOR," & vbCrLf & "          tblCurrencyFormat.DECIMAL_PLACES," & vbCrLf & "          tblStatutoryCurrency.From," & vbCrLf & "          tblStatutoryCurrency.Upto," & vbCrLf & "          IIf(-VaryCurr[pkCurID,'" & ExDate & "' ]<0,0,-VaryCurr[pkCurID,'" & ExDate & "' ])  AS LastSellCurrATE2 ," & vbCrLf & "          IIf(-VaryCurr[pkCURId,'" & ExDate & "' ]<0,tblStatutoryCurrency.Exchange_Rate,tblStatutoryCurrency.Exchange_Rate-VaryCurr[pkCurID,'" & ExDate & "' ])  AS NewSellCurrATE2 ," & vbCrLf & "          IIf(VaryCurr[pkCurID,'" & ExDate & "' ]<0,-VaryCurr[pkCurID,'" & ExDate & "' ],0)  AS LastBuyCurrATE2 ," & vbCrLf & "          IIf(VaryCurr[pkCURId,'" & ExDate & "' ]<0,NZero[tblStatutoryCurrency.Exchange_Rate+VaryCurr[pkCurID,'" & ExDate & "' ]],tblStatutoryCurrency.Exchange_Rate+VaryCurr[pkCurID,'" & ExDate & "' ])  AS NewBuyCurrATE2" & vbCrLf
     strSQL_MidPart = "FROM" & vbCrLf & "         tblCurrencyFormat," & vbCrLf & "         tblCurrencySymbol," & vbCrLf & "         tblStatutoryCurrency" & vbCrLf & "WHERE" & vbCrLf & "        (tblCurrencySymbol.pkSymbolID = tblCurrencyFormat.Fk_CurrSymbolID)" & vbCrLf & "AND     (tblCurrencyFormat.pkFormatID = tblStatutoryCurrency.CurrencySymbol)" & vbCrLf & "AND     VarCurr[pkCurID,'" & ExDate & "' ]" & vbCrLf
 
-    strSQL_FINAL = strSQL_FrontPart & strSQL_MidPart
-
-    Return strSQL_FINAL
+    Return strSQL_FrontPart & strSQL_MidPart
   End Function
 
   ''' <summary>
