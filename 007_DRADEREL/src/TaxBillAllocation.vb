@@ -703,9 +703,7 @@ Imports System.Globalization
     ''' </summary>
     Public Function CalculateAbatementTotal(ByVal ServiceAmount As Decimal) As Decimal
 
-        Dim AbatementAmount As Decimal = ServiceAmount
-
-        Return AbatementAmount
+        Return ServiceAmount
     End Function
 
     ''' <summary>

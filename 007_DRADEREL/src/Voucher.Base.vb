@@ -2106,10 +2106,7 @@ Public Overrides Sub Delete() Implements IVoucher.Delete
 
     'Used to prepare the SQL for Updating CommissionBooked Amount
     Private Function UpdateVouchersCommissionBookedAmountInSQL(ByVal dt As DataTable) As String
-        Dim queryString As String = ""
-
-
-        Return queryString
+        Return ""
     End Function
 
 
@@ -2246,34 +2243,24 @@ Public Overrides Sub Delete() Implements IVoucher.Delete
     ''' </summary>
     ''' <remarks></remarks>
     Private Function UpdateNewRefBillInSQL(ByVal VouchersID As Integer) As String
-        Dim queryString As String = ""
-
-        Return queryString
+        Return ""
     End Function
 
     Private Function UpdateExcisePurchaseBalanceQtyInSQL(ByVal VouchersID As Integer) As String
-        Dim queryString As String = ""
-
-        Return queryString
+        Return ""
     End Function
 
     Private Function UpdateStockValuationInSQL(ByVal VoucherTypeID As Integer) As String
-        Dim queryString As String = ""
-
-        Return queryString
+        Return ""
     End Function
 
     Private Function UpdateStockValuationDetailsInSQL(ByVal batchName As String, ByVal godownID As Integer, ByVal stockItemID As Integer) As String
-        Dim queryString As String = ""
-
-        Return queryString
+        Return ""
     End Function
 
 
     Private Function GetLastPhyStkSequenceInSQL(ByVal StockItemID As Integer, ByVal GodownID As Integer, ByVal BatchName As String) As String
-        Dim queryString As String = ""
-
-        Return queryString
+        Return ""
     End Function
 
     ''' <summary>
@@ -2281,9 +2268,7 @@ Public Overrides Sub Delete() Implements IVoucher.Delete
     ''' </summary>
     ''' <remarks></remarks>
     Private Function UpdateDrCrClosingBalanceForLedgerInSQL() As String
-        Dim queryString As String = ""
-
-        Return queryString
+        Return ""
     End Function
 
     ''' <summary>
@@ -2292,28 +2277,19 @@ Public Overrides Sub Delete() Implements IVoucher.Delete
     ''' <remarks></remarks>
 
     Private Function UpdateDrCrClosingBalanceInSQL(ByVal Amt As Decimal, ByVal LedgerID As Integer, ByVal IsDeemedPositive As Boolean) As String
-        Dim queryString As String = ""
-
-        Return queryString
+        Return ""
     End Function
 
     Private Function SaveExportDetailsInSQL() As String
-        Dim queryString As String = ""
-
-        Return queryString
+        Return ""
     End Function
 
     Private Function SaveExciseRulesInSQL() As String
-        Dim queryString As String = ""
-
-        Return queryString
+        Return ""
     End Function
 
     Private Function UpdateVouchersCommissionAmountInSQL(ByVal VouchersID As Integer) As String
-        Dim queryString As String = ""
-
-
-        Return queryString
+        Return ""
     End Function
 
 #End Region
