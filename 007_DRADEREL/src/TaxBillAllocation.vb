@@ -659,9 +659,9 @@ Imports System.Globalization
 #Region " Instance Methods "
 
     Public Sub CalculateServiceTaxCess(ByVal Amount As Decimal, ByVal ServiceTax As Decimal, ByVal Cess As Decimal, ByVal DrCr As String)
-        Dim tempAmount As Decimal = Amount / (Decimal.One + ServiceTax / oneHundred + Cess / oneHundred)
+        Dim amountExcludingTax As Decimal = Amount / (Decimal.One + ServiceTax / oneHundred + Cess / oneHundred)
 
-        Me.Amount = Math.Round(tempAmount, 2, MidpointRounding.AwayFromZero)
+        Me.Amount = Math.Round(amountExcludingTax, 2, MidpointRounding.AwayFromZero)
     End Sub
 
     ''' <summary>
