@@ -31,7 +31,7 @@ Imports DevExpress.XtraGrid.Views.Grid
         LoadViews()
 
         Me.PivotGrd.SaveLayoutToXml(LAY_DIR + DS_NAME_PY_JOINTS_ANALYSIS_PIVOT + XML_EXT)
-        cboViews_EditValueChanged(Nothing, Nothing) 'Bugfix, ref:#C0013
+        cboViews_EditValueChanged(Nothing, Nothing)
         Me.chkFinalised.Checked = True
 
 
@@ -47,7 +47,6 @@ Imports DevExpress.XtraGrid.Views.Grid
         If IsNothing(sender) Then
             Exit Sub
         End If
-        'Date: 29-10-2016 [Ref: Task ID= 13621]
         PivotGrd.BeginUpdate()
 
         ' The layout file is the one Alt+S saves: the view's displayed text in the Layouts folder.
@@ -55,7 +54,7 @@ Imports DevExpress.XtraGrid.Views.Grid
         If Not System.IO.File.Exists(sPivLayoutFileName) Then
             'Used BuildPivotGridLayout to save default layout if no view selected in cboBox
             BuildPivotGridLayout()
-            cboViews.EditValue = DEFAULT_PIVOT 'Ref:#C0013
+            cboViews.EditValue = DEFAULT_PIVOT
         Else
             PivotGrd.RestoreLayoutFromXml(sPivLayoutFileName)
         End If
