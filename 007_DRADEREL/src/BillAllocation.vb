@@ -471,7 +471,7 @@ Public Class BillAllocation : Inherits BaseChildEntity : Implements IBillAllocat
 #Region "SQL Methods"
 
     'This would return the Insert Query for BillAllocation
-    'Created on 08.06.2010 for Commit 3.2.
+    'Created on 08.06.2010.
     Friend Function GetSQL() As String
     End Function
 

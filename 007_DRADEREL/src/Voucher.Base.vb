@@ -80,7 +80,6 @@ Public Class Voucher
     Public strUDFs As String
     Public strOtherSaveFeatures As String
 
-    'Business Change ID:- 20041215-0178
     'Date of Business Change:- 2005-01-11
     'Description of Business Change:- Copy voucher feature needs to be supported.
     '                                 A different collection is needed to store details of the voucher source
@@ -94,15 +93,12 @@ Public Class Voucher
     Private strRemoteID As String
     Private strVoucherNumber As String
 
-    'Business Change ID:- 20081127-0044
     'Description of Business Change:- 
     '                   -> Added Code for Optimization in Payables and Receivables Module
-    'Document MOM Ref. No:- NA
     Private _IsCompleted As Boolean
     Private _IsDisputed As Boolean
     Private _DisputedNote As String
 
-    'Business Change ID:- 20091102-0007
     'Date of Business Change:- 02-11-2009
     'Description of Business Change:- Using for PaymentInvocie
     Private _IsItemInvoice As Boolean
