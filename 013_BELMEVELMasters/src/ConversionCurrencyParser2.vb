@@ -91,7 +91,6 @@ Public Class ConversionCurrencyParser2
             sTempBaseSign = CStr(Me.mBaseCurrencyName)
             sTempBaseAmount = CStr(Me.ForExConvAmount)
             sTempForeignSign = CStr(Me.mForExCurrencyName)
-            'SPEC 6.1 15 Dec 2004
             If BaseConvAmount <> 0 AndAlso ForExConvAmount <> 0 Then
                 sTempForeignAmount = CStr(Me.BaseConvAmount / Me.ForExConvAmount)
             Else
