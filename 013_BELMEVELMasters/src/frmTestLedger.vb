@@ -413,7 +413,7 @@ Partial Public Class frmTestLedger
     ''' focused control.
     ''' </summary>
     Private Sub frmTestLedger_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-        If (e.KeyCode = Keys.X Or e.KeyCode = Keys.D) AndAlso e.Control = True AndAlso e.KeyCode <> 0 Then
+        If (e.KeyCode = Keys.X Or e.KeyCode = Keys.D) AndAlso e.Control = True AndAlso e.KeyCode <> Keys.None Then
             Me.Text = "Ledger"
             Me.Tag = cWindowMode.wmWindowNew
         End If
