@@ -245,7 +245,7 @@ End Interface
     ''' </summary>
     Public ReadOnly Property IsPrimary() As Boolean Implements IAccountGroup.IsPrimary
         Get
-            Return CType(CBool(Me.IsParent), Boolean)
+            Return Me.IsParent
         End Get
 
     End Property

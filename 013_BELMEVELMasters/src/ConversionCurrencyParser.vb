@@ -120,9 +120,9 @@ Public Class ConversionCurrencyParser
 
         Dim retStr2 As String
         If sBaseAmount.Length <> 0 Then
-            sTempBaseSign = CStr(Me.mBaseCurrencyName)
+            sTempBaseSign = Me.mBaseCurrencyName
             sTempBaseAmount = CStr(Me.ForExConvAmount)
-            sTempForeignSign = CStr(Me.mForExCurrencyName)
+            sTempForeignSign = Me.mForExCurrencyName
             ' The ratio of the two parsed amounts: 7500 and 100 give 75. A zero foreign amount
             ' throws DivideByZeroException.
             sTempForeignAmount = CStr(Me.BaseConvAmount / Me.ForExConvAmount)
@@ -130,9 +130,9 @@ Public Class ConversionCurrencyParser
             ' Prints the base amount and name, the ratio, the foreign name and the rate.
             retstr = sTempBaseAmount & " " & sTempBaseSign & " = " & sTempForeignAmount & " " & sTempForeignSign & " @ " & Me.mConvertionRate
         ElseIf sBaseAmount.Length = 0 Then
-            sTempBaseSign = CStr(Me.mBaseCurrencyName)
+            sTempBaseSign = Me.mBaseCurrencyName
             sTempBaseAmount = CStr(Me.ForExConvAmount)
-            sTempForeignSign = CStr(Me.mForExCurrencyName)
+            sTempForeignSign = Me.mForExCurrencyName
             sTempForeignAmount = CStr(Me.BaseConvAmount / Me.ForExConvAmount)
             dConvRate = Me.mConvertionRate
             retStr2 = CStr(GetCurrencyExchangeRate())

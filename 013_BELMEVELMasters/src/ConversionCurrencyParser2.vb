@@ -88,9 +88,9 @@ Public Class ConversionCurrencyParser2
         ' Under VB string comparison a Nothing field equals "", so an unset base amount takes the
         ' ElseIf branch.
         If sBaseAmountStr <> "" Then
-            sTempBaseSign = CStr(Me.mBaseCurrencyName)
+            sTempBaseSign = Me.mBaseCurrencyName
             sTempBaseAmount = CStr(Me.ForExConvAmount)
-            sTempForeignSign = CStr(Me.mForExCurrencyName)
+            sTempForeignSign = Me.mForExCurrencyName
             If BaseConvAmount <> 0 AndAlso ForExConvAmount <> 0 Then
                 sTempForeignAmount = CStr(Me.BaseConvAmount / Me.ForExConvAmount)
             Else

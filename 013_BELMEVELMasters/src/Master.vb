@@ -1341,7 +1341,7 @@ Public Class MasterXML
         Dim IPro As IProcess
         Dim body As String
         Dim request As String
-        request = CType(Company.ToConstantName(), String)
+        request = Company.ToConstantName()
         body = "<REQUESTDATA>" & _
               "<STATICVARIABLES>" & "<SVCURRENTCOMPANY>" & Company & "</SVCURRENTCOMPANY>" & fetchMaster() & _
               "</STATICVARIABLES>" & _
