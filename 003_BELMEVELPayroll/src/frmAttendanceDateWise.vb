@@ -506,7 +506,7 @@ Friend Class frmAttendanceDateWise
         ' Details are saved only for production-based salary, and only for day rows.
         If IsSalaryOnProductionBasis = True Then
             If dr("Parameter").ToString() = "Work Days " Then
-                Dim obj As AttendanceExtraInfo = CType(GetExtraInfo(CInt(parentID), "WORK-HOURS-OBJ"), AttendanceExtraInfo)
+                Dim obj As AttendanceExtraInfo = CType(GetExtraInfo(parentID, "WORK-HOURS-OBJ"), AttendanceExtraInfo)
 
 
                 ' In time, out time and work hours come from the WORK-HOURS-OBJ object, not from

@@ -561,8 +561,8 @@ Partial Friend Class frmEmployeeMaster : Inherits MasterBaseNew : Implements IDa
 
         ' When the selected payment item is Cash, both the weekly-off label and the weekly-off
         ' combo are disabled. The item is found by matching the displayed text.
-        lblWOName.Enabled = Not (CType(cmbPayment.Properties.Items.Item(CInt(cmbPayment.Properties.Items.IndexOf(cmbPayment.Text))), Landevel.UI.XpComboItem).ItemData = eModeOfPayment.Cash)
-        cmbWOName.Enabled = Not (CType(cmbPayment.Properties.Items.Item(CInt(cmbPayment.Properties.Items.IndexOf(cmbPayment.Text))), Landevel.UI.XpComboItem).ItemData = eModeOfPayment.Cash)
+        lblWOName.Enabled = Not (CType(cmbPayment.Properties.Items.Item(cmbPayment.Properties.Items.IndexOf(cmbPayment.Text)), Landevel.UI.XpComboItem).ItemData = eModeOfPayment.Cash)
+        cmbWOName.Enabled = Not (CType(cmbPayment.Properties.Items.Item(cmbPayment.Properties.Items.IndexOf(cmbPayment.Text)), Landevel.UI.XpComboItem).ItemData = eModeOfPayment.Cash)
 
     End Sub
 
