@@ -230,7 +230,7 @@ Public Class CurrencyParser
             tmpBaseCrmAmount = CType(sTempBaseAmount, Decimal) * Math.Round(1 / dConvRate, 2)
             ' Keeps two decimals by cutting toward zero: 1.239 becomes 1.23 and -1.239 becomes
             ' -1.23.
-            tmpBaseCrmAmount = CType(System.Math.Truncate(tmpBaseCrmAmount * 100) / 100, Decimal)
+            tmpBaseCrmAmount = System.Math.Truncate(tmpBaseCrmAmount * 100) / 100
 
             Dim Tempdate As Date = CType(Me.dtExchangeDate.ToString("yyyy/MM/dd"), Date)
             Dim oReadCurrency As New CurrencyLayerDesc.ReadCurrency
@@ -245,7 +245,7 @@ Public Class CurrencyParser
                 tmpForExCrmAmount = CType(sTempBaseAmount, Decimal) * (System.Math.Round(oReadCurrency.STANDARD_RATE, 4))
 
                 'This will truncate ExCrmAmount to 2 precisions
-                tmpForExCrmAmount = CType(System.Math.Truncate(tmpForExCrmAmount * 100) / 100, Decimal)
+                tmpForExCrmAmount = System.Math.Truncate(tmpForExCrmAmount * 100) / 100
 
                 Dim BaseCrmAmountTemp As Decimal
 
@@ -256,9 +256,9 @@ Public Class CurrencyParser
                     sTempBaseSign = Me.mBaseCurrencyName
                     sTempForeignSign = Me.mBaseCurrencyName
                     BaseCrmAmountTemp = CDec(sTempForeignAmount) * CDec(sTempBaseAmount)
-                    BaseCrmAmountTemp = CType(System.Math.Truncate(BaseCrmAmountTemp * 100) / 100, Decimal)
+                    BaseCrmAmountTemp = System.Math.Truncate(BaseCrmAmountTemp * 100) / 100
                     tmpBaseCrmAmount = CType(sTempBaseAmount, Decimal) * oReadCurrency.STANDARD_RATE
-                    tmpBaseCrmAmount = CType(System.Math.Truncate(tmpBaseCrmAmount * 100) / 100, Decimal)
+                    tmpBaseCrmAmount = System.Math.Truncate(tmpBaseCrmAmount * 100) / 100
                     If dConvRate <> oReadCurrency.STANDARD_RATE Then
                         dConvRate = oReadCurrency.STANDARD_RATE
                         dConvRate = Decimal.Parse(dConvRate.ToString("0.00####"))
@@ -274,7 +274,7 @@ Public Class CurrencyParser
                         Else
                             retStr = " @ " & sTempBaseAmount & " " & sTempBaseSign & " " & dConvRate & "" & " -" & sTempForeignAmount & " " & sTempForeignSign
                         End If
-                        BaseCrmAmountTemp = CType(System.Math.Truncate(BaseCrmAmountTemp * 100) / 100, Decimal)
+                        BaseCrmAmountTemp = System.Math.Truncate(BaseCrmAmountTemp * 100) / 100
 
 
                     Else
@@ -316,7 +316,7 @@ Public Class CurrencyParser
                         Else
                             retStr = " @ " & sTempBaseAmount & " " & sTempBaseSign & " " & dConvRate & " " & sTempForeignAmount & " " & sTempForeignSign
                         End If
-                        BaseCrmAmountTemp = CType(System.Math.Truncate(BaseCrmAmountTemp * 100) / 100, Decimal)
+                        BaseCrmAmountTemp = System.Math.Truncate(BaseCrmAmountTemp * 100) / 100
 
 
                     Else
