@@ -3,7 +3,7 @@ Imports System.IO
 Imports log4net
 #End Region
 Public Class LogFile
-    Private i As Integer
+    Private mLogLength As Integer
     Private sLog As Microsoft.VisualBasic.Logging.FileLogTraceListener
     Public Sub New()
         sLog = New Microsoft.VisualBasic.Logging.FileLogTraceListener()
@@ -17,8 +17,8 @@ Public Class LogFile
         Dim sr As StreamReader
         sr = File.OpenText(sLog.FullLogFileName)
         ' Counts characters in the whole log file, not lines or entries.
-        i = sr.ReadToEnd.Length
+        mLogLength = sr.ReadToEnd.Length
         sr.Close()
-        Return i
+        Return mLogLength
     End Function
 End Class

@@ -70,7 +70,7 @@ Friend Class TotalsPanel1
     Inherits System.Windows.Forms.Panel
 
     Private mGrd As Syncfusion.Windows.Forms.Grid.GridControl
-    Private mHt As Hashtable
+    Private mColumnValues As Hashtable
     Private mStartColor As Color
 
     Public Sub New()
@@ -108,17 +108,17 @@ Friend Class TotalsPanel1
     ''' </summary>
     Default Public Property Item(ByVal colIndex As Integer) As String
         Get
-            If mHt Is Nothing Then
+            If mColumnValues Is Nothing Then
                 Return ""
             End If
-            Return mHt(colIndex)
+            Return mColumnValues(colIndex)
         End Get
         Set(ByVal value As String)
-            If mHt Is Nothing Then
-                mHt = New Hashtable
+            If mColumnValues Is Nothing Then
+                mColumnValues = New Hashtable
             End If
 
-            mHt(colIndex) = value
+            mColumnValues(colIndex) = value
 
         End Set
     End Property

@@ -288,8 +288,8 @@ Public Class frmPOSDetails
     Private Sub CreatePriceLevel()
         Try
             Dim objGodowns As IGodowns
-            Dim Str1 As String
-            Dim arr1() As String
+            Dim godownInvalidFields As String
+            Dim godownInvalidFieldParts() As String
             Dim objGodownColl As IGodownsColl
             objGodownColl = pPCs.CreateObject("GodownsColl")
             objGodownColl.DBName = "CompanyInfo"
@@ -298,10 +298,10 @@ Public Class frmPOSDetails
             objGodowns = objGodownColl.Add("PL")
             objGodowns.GodownNo = 1
             objGodowns.SetField("MSFLGINACTIVE", "A")
-            Str1 = objGodownColl.GetInvalidPartialFields("GodownsColl")
-            arr1 = Split(Str1, "~")
-            If arr1(1) <> "" Then
-                pPCs.UpdateFields(objGodownColl, arr1(1))
+            godownInvalidFields = objGodownColl.GetInvalidPartialFields("GodownsColl")
+            godownInvalidFieldParts = Split(godownInvalidFields, "~")
+            If godownInvalidFieldParts(1) <> "" Then
+                pPCs.UpdateFields(objGodownColl, godownInvalidFieldParts(1))
 
             End If
 
@@ -309,18 +309,18 @@ Public Class frmPOSDetails
             objGodowns = objGodownColl.Add("PL1")
             objGodowns.GodownNo = 2
             objGodowns.SetField("MSFLGINACTIVE", "A")
-            Str1 = objGodownColl.GetInvalidPartialFields("GodownsColl")
-            arr1 = Split(Str1, "~")
-            If arr1(1) <> "" Then
+            godownInvalidFields = objGodownColl.GetInvalidPartialFields("GodownsColl")
+            godownInvalidFieldParts = Split(godownInvalidFields, "~")
+            If godownInvalidFieldParts(1) <> "" Then
 
-                pPCs.UpdateFields(objGodownColl, arr1(1))
+                pPCs.UpdateFields(objGodownColl, godownInvalidFieldParts(1))
 
             End If
 
             Dim objLedColl As ILedgerColl
             Dim objLedger As ILedger
-            Dim Str As String
-            Dim Arr() As String
+            Dim ledgerInvalidFields As String
+            Dim ledgerInvalidFieldParts() As String
             objLedColl = pPCs.CreateObject("LedgersColl")
             objLedColl.DBName = "CompanyInfo"
             StartPartialUpdation("LedgersColl", "Ledgers")
@@ -329,18 +329,18 @@ Public Class frmPOSDetails
             objLedger.SetField("MSFLGINACTIVE", "A")
             objLedColl.SetField("MSFLGINACTIVE", "A")
 
-            Str = objLedColl.GetInvalidPartialFields("LedgersColl")
-            Arr = Split(Str, "~")
-            If Arr(1) <> "" Then
-                pPCs.UpdateFields(objLedColl, Arr(1))
+            ledgerInvalidFields = objLedColl.GetInvalidPartialFields("LedgersColl")
+            ledgerInvalidFieldParts = Split(ledgerInvalidFields, "~")
+            If ledgerInvalidFieldParts(1) <> "" Then
+                pPCs.UpdateFields(objLedColl, ledgerInvalidFieldParts(1))
             End If
             objLedger = objLedColl.Add("P2")
             objLedger.GroupNo = 19
             objLedger.SetField("MSFLGINACTIVE", "A")
-            Str = objLedColl.GetInvalidPartialFields("LedgersColl")
-            Arr = Split(Str, "~")
-            If Arr(1) <> "" Then
-                pPCs.UpdateFields(objLedColl, Arr(1))
+            ledgerInvalidFields = objLedColl.GetInvalidPartialFields("LedgersColl")
+            ledgerInvalidFieldParts = Split(ledgerInvalidFields, "~")
+            If ledgerInvalidFieldParts(1) <> "" Then
+                pPCs.UpdateFields(objLedColl, ledgerInvalidFieldParts(1))
             End If
 
         Catch ex As Exception

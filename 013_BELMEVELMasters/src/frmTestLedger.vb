@@ -836,15 +836,15 @@ Partial Public Class frmTestLedger
     ''' </summary>
     Public Function SaveImplementation() As Boolean
 
-        Dim temp As String
+        Dim existingName As String
         If txtName.Text.Trim() = "" Then
             ShowRequiredFieldErrorBalloon(txtName)
             txtName.Focus()
             Return False
         End If
         If (ledger.Name <> txtName.Text) Then
-            temp = New DBMisc().ExecuteQueryReturnField("SELECT Name FROM Ledger WHERE Name = @p0", txtName.Text)
-            If Not temp Is Nothing Then
+            existingName = New DBMisc().ExecuteQueryReturnField("SELECT Name FROM Ledger WHERE Name = @p0", txtName.Text)
+            If Not existingName Is Nothing Then
                 txtName.Focus()
                 Return False
             End If
