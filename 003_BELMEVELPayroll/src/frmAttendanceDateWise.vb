@@ -259,17 +259,17 @@ Friend Class frmAttendanceDateWise
         For Each emp As IEmployee In lst
             ' One object is reused for every day of this employee, and DayIsHoliday and Weekday
             ' are overwritten on each pass, so after the loop it holds the last day's values.
-            Dim s As New AttendanceExtraInfo()
-            s.DayIsHoliday = False
-            s.ProductID = -1 : s.UnitsProduced = -1 : s.CustomerID = -1
+            Dim extraInfo As New AttendanceExtraInfo()
+            extraInfo.DayIsHoliday = False
+            extraInfo.ProductID = -1 : extraInfo.UnitsProduced = -1 : extraInfo.CustomerID = -1
 
             Dim dateAccessor As New AttendanceDateAccessor(emp.ID, dtMonthYear.Value)
             Dim table As System.Data.DataTable = dateAccessor.GetData()
 
             ' This loop variable shadows the class field day, which is not touched here.
             For Each day As DateTime In CommonFuncs.GetDaysInMonth(dtMonthYear.Value)
-                s.DayIsHoliday = IsHoliday(day)
-                s.Weekday = day.DayOfWeek
+                extraInfo.DayIsHoliday = IsHoliday(day)
+                extraInfo.Weekday = day.DayOfWeek
                 Dim drDay As DataRow = dt.NewRow()
                 drDay("ParentID") = emp.ID 'set parentID
                 ' ToShortDateString uses the current culture, and Convert.ToDateTime reads it back
@@ -281,9 +281,9 @@ Friend Class frmAttendanceDateWise
                 ' from being filled or saved.
                 drDay("Parameter") = "Work Days "
                 drDay("EmployeeName") = emp.Name
-                drDay("DayIsHoliday") = s.DayIsHoliday
+                drDay("DayIsHoliday") = extraInfo.DayIsHoliday
                 FillStoredDay(drDay, table, day)
-                StoreEmployeeData(emp, s)
+                StoreEmployeeData(emp, extraInfo)
 
                 dt.Rows.Add(drDay)
             Next
@@ -293,7 +293,7 @@ Friend Class frmAttendanceDateWise
             drInTime("Date") = dtMonthYear.Value.ToShortDateString
             drInTime("Parameter") = InTime
             drInTime("EmployeeName") = ""
-            StoreEmployeeData(emp, s)
+            StoreEmployeeData(emp, extraInfo)
 
             dt.Rows.Add(drInTime)
 
@@ -302,7 +302,7 @@ Friend Class frmAttendanceDateWise
             drOutTime("Date") = dtMonthYear.Value
             drOutTime("Parameter") = OutTime
             drOutTime("EmployeeName") = ""
-            StoreEmployeeData(emp, s)
+            StoreEmployeeData(emp, extraInfo)
 
             dt.Rows.Add(drOutTime)
 
@@ -311,7 +311,7 @@ Friend Class frmAttendanceDateWise
             drworktime("Date") = dtMonthYear.Value
             drworktime("Parameter") = TotalWorkingHours
             drworktime("EmployeeName") = emp.Name
-            StoreEmployeeData(emp, s)
+            StoreEmployeeData(emp, extraInfo)
 
             dt.Rows.Add(drworktime)
 
@@ -320,7 +320,7 @@ Friend Class frmAttendanceDateWise
             drunitsproduced("Date") = dtMonthYear.Value
             drunitsproduced("Parameter") = UnitsProducedSold
             drunitsproduced("EmployeeName") = emp.Name
-            StoreEmployeeData(emp, s)
+            StoreEmployeeData(emp, extraInfo)
 
             dt.Rows.Add(drunitsproduced)
 
@@ -329,7 +329,7 @@ Friend Class frmAttendanceDateWise
             drAbsent("Date") = dtMonthYear.Value
             drAbsent("Parameter") = Absent
             drAbsent("EmployeeName") = emp.Name
-            StoreEmployeeData(emp, s)
+            StoreEmployeeData(emp, extraInfo)
 
             dt.Rows.Add(drAbsent)
 
