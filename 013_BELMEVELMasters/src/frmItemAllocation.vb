@@ -42,8 +42,7 @@ Partial Public Class frmItemAllocation
     Private Const iStartRow As Integer = 4
     Private BaseUnitDecimalPlaces As Integer
     ''' <summary>
-    ''' Column indexes into grd. Literal column numbers used elsewhere in this form match these
-    ''' values, so 2 is Extra and 3 is Godown.
+    ''' Column indexes into grd.
     ''' </summary>
     Private Enum ITEM_ECOL
         Extra = 2
@@ -572,7 +571,7 @@ End Structure
                 ' Grid row iRow maps to dtUnits row iRow - 1. A unit of a single space blanks the
                 ' Extra column and skips all styling below, including the dates.
                 If dtUnits.Rows(iRow - 1).Item("Units") = " " Then
-                    grd.Item(iRow, 2) = ""
+                    grd.Item(iRow, ITEM_ECOL.Extra) = ""
                     Exit Sub
                 End If
             End If

@@ -252,7 +252,7 @@ Partial Public Class frmReorderLevel
     ''' <summary>
     ''' Values run Name=3, Unit=4, ConsumptionText=5, Period=6, PeriodType=7, PriorityText=8,
     ''' Priority=9, RoundingMethod=10, RoundingLimit=11. Inserting a member shifts every later
-    ''' column, the column count in GridLoad and the literal 6 in FillData.
+    ''' column and the column count in GridLoad.
     ''' </summary>
     Private Enum ECOL
         Name = 3
@@ -617,13 +617,13 @@ Partial Public Class frmReorderLevel
 
                     ''For Reorder Level
                     grd.ResumeLayout()
-                    ' Column 6 is ECOL.Period, and a zero period ID shows as blank. A null in this
+                    ' A zero period ID shows as blank in the ECOL.Period column. A null in this
                     ' or the other ID columns makes CInt throw, and the catch below then stops
                     ' filling the remaining items.
                     If CInt(dr("Per_PeriodID")) = 0 Then
-                        grd.SetCellValue(dRowR, 6, "")
+                        grd.SetCellValue(dRowR, ECOL.Period, "")
                     Else
-                        grd.SetCellValue(dRowR, 6, dr("Per_PeriodName"))
+                        grd.SetCellValue(dRowR, ECOL.Period, dr("Per_PeriodName"))
                     End If
 
 
