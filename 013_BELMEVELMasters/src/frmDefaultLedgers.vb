@@ -71,9 +71,7 @@ Partial Friend Class frmDefaultLedgers
 
 #Region "Enumerations"
     ''' <summary>
-    ''' Column numbers used in both grd and grd1. GetTotal reads column 6 and CheckPerDataInGrid
-    ''' reads column 5 by number. Those stand for Percentage and VatClass, so renumbering here must
-    ''' be carried into those literals.
+    ''' Column numbers used in both grd and grd1.
     ''' </summary>
     Private Enum ECOL
         ID = 3
@@ -319,7 +317,7 @@ Partial Friend Class frmDefaultLedgers
             If rowIndex <> index Then
 
                 ' The stored text may carry a percent sign, so it is stripped before adding.
-                totalPercentage += g.GetCellValue(index, 6).RemovePercentageSign()
+                totalPercentage += g.GetCellValue(index, ECOL.Percentage).RemovePercentageSign()
 
             Else
 
@@ -372,7 +370,7 @@ Partial Friend Class frmDefaultLedgers
                     ShowErrorMessage("Empty Value not allowed for Percentage")
                     Exit Function
                 End If
-                Trim(.GetCellText(j, 5))
+                Trim(.GetCellText(j, ECOL.VatClass))
             Next
         End With
         Return True
