@@ -26,7 +26,7 @@ Public Class frmCostCentreClass
     ''' </summary>
     Private Const MAXIMUM_PERCENTAGE As Integer = 100
     ''' <summary>
-    ''' First grid row that holds data. The tab handling below uses the same row as a literal 2.
+    ''' First grid row that holds data.
     ''' </summary>
     Private Const iStartRow As Integer = 2
     Private Const CHECKTOTAL As String = "CheckTotal"
@@ -247,12 +247,11 @@ Public Class frmCostCentreClass
     End Sub
 
     Private Sub txtCCClassName_ProcessTabKey(ByVal forward As Boolean)
-        ' Only a backward Tab is handled. It moves focus to row 2, column 2, which is the first
-        ' data row (iStartRow) and the Category column (ECOL.CostCategory). Update these literals
-        ' if either of those values changes. A forward Tab does nothing here.
+        ' Only a backward Tab is handled. It moves focus to the first data row (iStartRow) and the
+        ' Category column (ECOL.CostCategory). A forward Tab does nothing here.
         If Not forward Then
             grd.SetFocus()
-            grd.SetActiveCell(2, 2)
+            grd.SetActiveCell(iStartRow, ECOL.CostCategory)
         End If
     End Sub
 

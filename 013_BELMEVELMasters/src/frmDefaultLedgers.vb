@@ -61,8 +61,7 @@ Partial Friend Class frmDefaultLedgers
     Private isInvalidData As Boolean
     Private Const TOTAL As Integer = 100
     ''' <summary>
-    ''' First entry row. GetTotal and GetTotalPercentage start their loops at a literal 4, so a
-    ''' change here has to be carried into those loops.
+    ''' First entry row. GetTotal and GetTotalPercentage start their loops here.
     ''' </summary>
     Private Const iStartRow As Integer = 4
 
@@ -313,7 +312,7 @@ Partial Friend Class frmDefaultLedgers
         ' holding 40, 30 and 20, with row 5 being changed to 50, give 40 + 50 + 20 = 110.
         Dim totalPercentage As Decimal = 0
 
-        For index As Integer = 4 To g.RowCount
+        For index As Integer = iStartRow To g.RowCount
             If rowIndex <> index Then
 
                 ' The stored text may carry a percent sign, so it is stripped before adding.
@@ -413,7 +412,7 @@ Partial Friend Class frmDefaultLedgers
         ' stripped.
         Dim total As Decimal = 0
 
-        For index As Integer = 4 To g.RowCount
+        For index As Integer = iStartRow To g.RowCount
             If rowIndex <> index Then
                 total += g.GetCellValue(index, ECOL.PERCENTAGE) 'Value
             Else
