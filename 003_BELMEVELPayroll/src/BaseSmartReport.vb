@@ -18,7 +18,7 @@ Friend Class BaseSmartReport
         ' Register the data storage variables.
         DictFiles = New Dictionary(Of String, String)()
     End Sub
-    Private Sub BaseReport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BaseSmartReport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         lblReportName.Text = report.ReportName
         btnDesigner.Visible = report.AllowDesign
         ' ShowReport must run before FillViews. Selecting the first view raises

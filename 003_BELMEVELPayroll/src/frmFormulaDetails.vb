@@ -372,7 +372,7 @@ Friend Class frmFormulaDetails
     Private Sub frmFormulaDetails_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
     End Sub
 
-    Private Sub frmPymtHeadDtls_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub frmFormulaDetails_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         FillAllCombo()
         FillPaymentHeadCombo()
         FormatGrid()

@@ -18,7 +18,7 @@ Public Class frmHolidayCalender
     Dim holidayLayer As ICompanyHoliday         'object of business layer
     Dim holidayView As ICompanyHolidayView      'object of business View
     Private StartDate As DateTime = Today
-    Private Sub frmWeeklyHoliday_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmHolidayCalender_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call frmSetup(Me)
         sControl.Views.DayView.ShowAllDayArea = True
         sControl.ActiveViewType = SchedulerViewType.Day

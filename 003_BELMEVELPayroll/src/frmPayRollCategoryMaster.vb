@@ -160,7 +160,7 @@ Partial Friend Class frmPayRollCategoryMaster
     ''' <summary>
     ''' Unlike the payment head form, this form does not record currentCategory on load.
     ''' </summary>
-    Private Sub frmCategoryMaster_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPayRollCategoryMaster_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         view = New PayRollCategoryView(Me)
         Me.Status = FormStatus.Add
         RetrieveData()

@@ -7,11 +7,11 @@ Friend Class frmPaymentStatus
 
     Public paymentType As Enums.ePaymentType
 
-    Private Sub frmPaymentMode_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmPaymentStatus_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If Me.DialogResult = Windows.Forms.DialogResult.Cancel Then e.Cancel = False
     End Sub
 
-    Private Sub frmPaymentMode_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPaymentStatus_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' This local shadows the public field, so loading never changes the field.
         Dim paymentType As Enums.ePaymentType
