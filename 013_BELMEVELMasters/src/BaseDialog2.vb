@@ -70,7 +70,7 @@ Public Class BaseDialog2
     End Sub
 
     ''' <summary>Puts OK and Cancel in the dialog's bottom right corner, above its own controls.</summary>
-    Private Sub BaseDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BaseDialog2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ButtonCancel.Location = New Point(ClientSize.Width - ButtonCancel.Width - 8, ClientSize.Height - ButtonCancel.Height - 8)
         ButtonOK.Location = New Point(ButtonCancel.Left - ButtonOK.Width - 8, ButtonCancel.Top)
         ButtonOK.BringToFront()

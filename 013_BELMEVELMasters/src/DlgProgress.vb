@@ -13,7 +13,7 @@ Public Class DlgProgress
     ''' <summary>
     ''' The wait note is shown only when HideProgressBar is False. The designer starts it hidden.
     ''' </summary>
-    Private Sub DlgDatabaseUpdate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub DlgProgress_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If TaxProCode.CompanyInfo.HideProgressBar Then
             Label1.Visible = False
         Else

@@ -37,7 +37,7 @@ Public Class DlgProgressNew
         Timer1.Enabled = False
     End Sub
 
-    Private Sub DlgDatabaseUpdate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub DlgProgressNew_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If TaxProCode.CompanyInfo.HideProgressBar Then
             Label1.Visible = False
         Else

@@ -11,7 +11,7 @@ Public Class FrmAutoLedger
     Dim ds As DataSet
 
 #Region "Initialization of Accounts Tree on Load"
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmAutoLedger_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If Not Me.VerifySecurity Then Me.AccessDenied()
         Cursor = Cursors.AppStarting
         InitData()

@@ -9,7 +9,7 @@ Public Class FrmAutoUnitOfMeasurement
 
     Dim ds As DataSet
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmAutoUnitOfMeasurement_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If Not Me.VerifySecurity Then Me.AccessDenied()
         Cursor = Cursors.AppStarting
         InitData()

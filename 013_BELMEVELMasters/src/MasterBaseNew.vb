@@ -489,7 +489,7 @@ Public Class MasterBaseNew
     Private Sub MasterBaseNew_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
 
     End Sub
-    Private Sub MasterBase_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub MasterBaseNew_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         For Each c As Control In Controls.Cast(Of Control)().Where(Function(k) k.Dock = DockStyle.None).ToList()
             pnlOuterSub.Controls.Add(c)
         Next
@@ -530,7 +530,7 @@ Public Class MasterBaseNew
     ''' <summary>
     ''' Setting e.Cancel to True keeps the form open (an input that fails its check does not).
     ''' </summary>
-    Private Sub MasterBase_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub MasterBaseNew_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         e.Cancel = False
         FormIsClosing(sender, e)
     End Sub

@@ -127,7 +127,7 @@ Friend Class TotalsPanel1
     ''' Three brushes over the client area, at 315, 320 and 325 degrees, blend DarkGray to
     ''' Aquamarine, Aquamarine to PowderBlue, and PowderBlue back to DarkGray.
     ''' </summary>
-    Private Sub TotalsPanel_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+    Private Sub TotalsPanel1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
 
         Dim g As Graphics = e.Graphics
         Dim c1 As Color = Color.DarkGray

@@ -72,7 +72,7 @@ Public Class frmCurrency
         End Get
     End Property
 
-    Private Sub frmCurrencyMaster_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub frmCurrency_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         IntializeStdRateGrid()
         IntializeGrid(grdSellingRate)
         IntializeGrid(grdBuyingRate)

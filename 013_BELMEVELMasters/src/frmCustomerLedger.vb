@@ -43,7 +43,7 @@ Partial Public Class frmCustomerLedger
     ''' <summary>The LedgerAddressDetail column each address field fills.</summary>
     Private Shared ReadOnly AddressColumns As String() = {"Company", "ContactPerson", "Address", "City", "State", "PinCode", "Country", "BusinessPhone", "BusinessPhoneOptional", "MobileNo", "Fax", "EMail", "HomePhone", "HomePhone2"}
 
-    Private Sub frmAddress_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmCustomerLedger_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FillGroups()
         FillUnderViewCombo()
         CreateNew()

@@ -43,7 +43,7 @@ Public Class frmImportFromExcel
     End Sub
 
     'This event handler gets fired up when form is being activated
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmImportFromExcel_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ApplyTheme()
         VerifySecurity()
         importData = New ImportFromExcel

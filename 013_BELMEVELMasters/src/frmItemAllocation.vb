@@ -85,7 +85,7 @@ End Structure
     ''' Hides the form first. TAB is cleared after the Try, so it is reset even if setting
     ''' eventCancel or SuppressEscape throws.
     ''' </summary>
-    Private Sub frmItemAllocationNEW_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub frmItemAllocation_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Me.Hide()
         Try
 
@@ -109,7 +109,7 @@ End Structure
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     ''' -----------------------------------------------------------------
-    Private Sub frmItemAllocationNEW_Accept(ByVal sender As Object, ByRef e As System.ComponentModel.CancelEventArgs) Handles MyBase.Accept
+    Private Sub frmItemAllocation_Accept(ByVal sender As Object, ByRef e As System.ComponentModel.CancelEventArgs) Handles MyBase.Accept
         Try
             ' AcceptScreen may set e.Cancel. The copies into columns 2 (Extra) and 3 (Godown) run
             ' only when the accept still stands.

@@ -24,7 +24,7 @@ Partial Public Class frmOpeningBalanceOfExtraUnits
 
 #End Region
 
-    Private Sub frmUnits_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmOpeningBalanceOfExtraUnits_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Load reads SI, so the form must be built with a non-Nothing item. Both boxes use the
         ' base unit's decimal places.
         Me.txtUnit2.DecimalPlaces = SI.BaseUnitDecimalPlaces
@@ -67,7 +67,7 @@ Partial Public Class frmOpeningBalanceOfExtraUnits
     ''' Makes the effect of clicking accept, but does not close the form. Also saves the form
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub frmUnits_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmOpeningBalanceOfExtraUnits_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         'base class also has a check for dirty
         If e.CloseReason = CloseReason.UserClosing Then
             ' Only a close started by the user runs GetData, and its return value is ignored.

@@ -19,7 +19,7 @@ Partial Public Class frmProjects
     End Sub
     Private Sub frmProjects_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
     End Sub
-    Private Sub frmProject_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub frmProjects_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         FillParentProjects()
         FillStatus()
         prj = DAL.primeData.CreateProject
@@ -31,7 +31,7 @@ Partial Public Class frmProjects
         FillProjects()
     End Sub
 
-    Private Sub frmProject_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub frmProjects_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
     End Sub
 
     Private Sub ITrackFeatures_FeaturesChanged() Implements ITrackFeatures.FeaturesChanged

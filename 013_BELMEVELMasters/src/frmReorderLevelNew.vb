@@ -9,7 +9,7 @@ Partial Public Class frmReorderLevelNew
     ''' row-to-ID entries into it. Its columns are added as ID then Row, and the positional Rows.Add
     ''' calls in FillData rely on that order.
     ''' </summary>
-    Private Sub frmReorderLevel_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub frmReorderLevelNew_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         dtID = New DataTable()
         dtID.Columns.Add("ID")
         dtID.Columns.Add("Row")
@@ -24,7 +24,7 @@ Partial Public Class frmReorderLevelNew
     ''' Runs the same permission checks as Load, after AddTaskItems, then moves focus to the group
     ''' selector.
     ''' </summary>
-    Private Sub frmReorderLevel_InsertCommonTasks(ByVal sender As Object) Handles MyBase.InsertCommonTasks
+    Private Sub frmReorderLevelNew_InsertCommonTasks(ByVal sender As Object) Handles MyBase.InsertCommonTasks
         AddTaskItems()
         HasPermissionToDelete()
         HasPermissionToSave()
@@ -35,7 +35,7 @@ Partial Public Class frmReorderLevelNew
     End Sub
 
     'Performs the action according to the Common Task Item selected from the Common Task Pane
-    Private Sub frmReorderLevel_CommonTasksItemClicked(ByVal tag As String) Handles MyBase.CommonTasksItemClicked
+    Private Sub frmReorderLevelNew_CommonTasksItemClicked(ByVal tag As String) Handles MyBase.CommonTasksItemClicked
         ' Tags other than these seven are ignored.
         Select Case tag
             Case "Save"

@@ -48,7 +48,7 @@ Public Class frmShowAttachments
 
     End Sub
 
-    Private Sub frmAttachments_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmShowAttachments_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Me.Text = "Current Attachments"
             FillAttachments()

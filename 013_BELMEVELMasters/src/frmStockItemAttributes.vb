@@ -95,7 +95,7 @@ Partial Public Class frmStockItemAttributes
 #End Region
 
 
-    Private Sub frmStkItem_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub frmStockItemAttributes_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         FillTemplates()
         CreateNew()
     End Sub
