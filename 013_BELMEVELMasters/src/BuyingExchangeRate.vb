@@ -137,19 +137,13 @@ Imports UtilityLibrary.Utility
     ''' </summary>
     Public Overrides Function GetXML() As String
 
-        Dim ParentXML As String
-
 #Region "before getXML code - user added"
 
 
 #End Region
 
         ' GetXML
-        ParentXML = MyBase.GetXML()
-
-
-        ' Return what we've done 
-        Return ParentXML
+        Return MyBase.GetXML()
 
     End Function
 
