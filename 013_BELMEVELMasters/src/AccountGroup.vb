@@ -545,10 +545,10 @@ End Interface
     Public Overrides Function GetXML() As String
 
         Try
-            Dim Str As String = ""
+            Dim xmlText As String = ""
 
             Dim XDoc As New XDocument(New XDeclaration("1.0", "utf-8", "yes"))
-            Dim x As XElement = New XElement(tagParent)
+            Dim xRoot As XElement = New XElement(tagParent)
 
             'Level 1 EEC Party
             Dim xEEC As XElement = New XElement(tagL1EECParty)
@@ -592,14 +592,14 @@ End Interface
             xEEC.Add(xGroup1)
             xEEC.Add(xAssociatedLedger)
 
-            x.Add(xEEC)
+            xRoot.Add(xEEC)
 
-            XDoc.Add(x)
+            XDoc.Add(xRoot)
 
-            Str = XDoc.ToString
+            xmlText = XDoc.ToString
             ' Removes the opening and closing m_version tags from the text after serialization.
-            Str = Str.Replace("<" & m_version & ">", "").Replace("</" & m_version & ">", "")
-            Return Str
+            xmlText = xmlText.Replace("<" & m_version & ">", "").Replace("</" & m_version & ">", "")
+            Return xmlText
 
         Catch ex As Exception
             Throw ex

@@ -118,7 +118,7 @@ Public Class ConversionCurrencyParser
         Dim dConvRate As Decimal
         Dim retstr As String
 
-        Dim retStr2 As String
+        Dim exchangeRateText As String
         If sBaseAmount.Length <> 0 Then
             sTempBaseSign = Me.mBaseCurrencyName
             sTempBaseAmount = CStr(Me.ForExConvAmount)
@@ -135,12 +135,12 @@ Public Class ConversionCurrencyParser
             sTempForeignSign = Me.mForExCurrencyName
             sTempForeignAmount = CStr(Me.BaseConvAmount / Me.ForExConvAmount)
             dConvRate = Me.mConvertionRate
-            retStr2 = CStr(GetCurrencyExchangeRate())
-            If retStr2 Is Nothing Then
+            exchangeRateText = CStr(GetCurrencyExchangeRate())
+            If exchangeRateText Is Nothing Then
                 Return retstr
             End If
 
-            dConvRate = CType(retStr2, Decimal)
+            dConvRate = CType(exchangeRateText, Decimal)
             sTempForeignAmount = (CType(sTempBaseAmount, Decimal) / dConvRate).ToString
             retstr = Me.mConvertionRate & " " & sTempBaseSign & " " & Me.mBaseCurrencyName & " = " & sTempForeignAmount & " " & sTempForeignSign & " @ " & Me.mConvertionRate
         End If

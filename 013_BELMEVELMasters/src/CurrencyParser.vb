@@ -348,18 +348,18 @@ Public Class CurrencyParser
             sTempForeignSign = Me.mBaseCurrencyName
             sTempForeignAmount = Me.mForeignCurrencyAmount.ToString
             dConvRate = Me.mConvertionRate
-            Dim retstr2 As String
+            Dim exchangeRateText As String
             ' With only a foreign amount, the rate comes from a fresh lookup for the date and
             ' type. The base is the foreign amount times the rate rounded to five decimals: 10 at
             ' 74.123456 uses 74.12346, giving 741.2346.
-            retstr2 = GetCurrencyExchangeRate(Me.dtExchangeDate, Me.ExchangeType)
-            If retstr2 Is Nothing Then
+            exchangeRateText = GetCurrencyExchangeRate(Me.dtExchangeDate, Me.ExchangeType)
+            If exchangeRateText Is Nothing Then
                 'if there is no conversion rate for a given currency no warning prompt
                 Return retStr
 
             End If
 
-            dConvRate = CType(retstr2, Decimal)
+            dConvRate = CType(exchangeRateText, Decimal)
             sTempBaseAmount = (Decimal.Parse(sTempForeignAmount) * Decimal.Parse(dConvRate.ToString("0.00###"))).ToString
             retStr = " @ " & dConvRate.ToString("0.00###") & " " & sTempBaseAmount & " " & sTempForeignSign
         End If
