@@ -53,8 +53,8 @@
     ''' keys come first. Both keys must convert to Integer; DBNull throws.
     ''' </summary>
     Public Function CompareTo(ByVal obj As Object) As Integer Implements System.IComparable.CompareTo
-        Dim BaseEntity1 As BaseEntity = CType(obj, BaseEntity)
-        Return CType(BaseEntity1.PrimaryKey, Integer) - CType(Me.PrimaryKey, Integer)
+        Dim otherEntity As BaseEntity = CType(obj, BaseEntity)
+        Return CType(otherEntity.PrimaryKey, Integer) - CType(Me.PrimaryKey, Integer)
     End Function
 
     Protected Overridable Function GetView() As IBaseView
