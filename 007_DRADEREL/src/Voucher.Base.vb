@@ -80,7 +80,6 @@ Public Class Voucher
     Public strUDFs As String
     Public strOtherSaveFeatures As String
 
-    'Business Change ID:- 20041215-0178
     'Date of Business Change:- 2005-01-11
     'Description of Business Change:- Copy voucher feature needs to be supported.
     '                                 A different collection is needed to store details of the voucher source
@@ -94,15 +93,12 @@ Public Class Voucher
     Private strRemoteID As String
     Private strVoucherNumber As String
 
-    'Business Change ID:- 20081127-0044
     'Description of Business Change:- 
     '                   -> Added Code for Optimization in Payables and Receivables Module
-    'Document MOM Ref. No:- NA
     Private _IsCompleted As Boolean
     Private _IsDisputed As Boolean
     Private _DisputedNote As String
 
-    'Business Change ID:- 20091102-0007
     'Date of Business Change:- 02-11-2009
     'Description of Business Change:- Using for PaymentInvocie
     Private _IsItemInvoice As Boolean
@@ -2106,10 +2102,7 @@ Public Overrides Sub Delete() Implements IVoucher.Delete
 
     'Used to prepare the SQL for Updating CommissionBooked Amount
     Private Function UpdateVouchersCommissionBookedAmountInSQL(ByVal dt As DataTable) As String
-        Dim queryString As String = ""
-
-
-        Return queryString
+        Return ""
     End Function
 
 
@@ -2246,34 +2239,24 @@ Public Overrides Sub Delete() Implements IVoucher.Delete
     ''' </summary>
     ''' <remarks></remarks>
     Private Function UpdateNewRefBillInSQL(ByVal VouchersID As Integer) As String
-        Dim queryString As String = ""
-
-        Return queryString
+        Return ""
     End Function
 
     Private Function UpdateExcisePurchaseBalanceQtyInSQL(ByVal VouchersID As Integer) As String
-        Dim queryString As String = ""
-
-        Return queryString
+        Return ""
     End Function
 
     Private Function UpdateStockValuationInSQL(ByVal VoucherTypeID As Integer) As String
-        Dim queryString As String = ""
-
-        Return queryString
+        Return ""
     End Function
 
     Private Function UpdateStockValuationDetailsInSQL(ByVal batchName As String, ByVal godownID As Integer, ByVal stockItemID As Integer) As String
-        Dim queryString As String = ""
-
-        Return queryString
+        Return ""
     End Function
 
 
     Private Function GetLastPhyStkSequenceInSQL(ByVal StockItemID As Integer, ByVal GodownID As Integer, ByVal BatchName As String) As String
-        Dim queryString As String = ""
-
-        Return queryString
+        Return ""
     End Function
 
     ''' <summary>
@@ -2281,9 +2264,7 @@ Public Overrides Sub Delete() Implements IVoucher.Delete
     ''' </summary>
     ''' <remarks></remarks>
     Private Function UpdateDrCrClosingBalanceForLedgerInSQL() As String
-        Dim queryString As String = ""
-
-        Return queryString
+        Return ""
     End Function
 
     ''' <summary>
@@ -2292,28 +2273,19 @@ Public Overrides Sub Delete() Implements IVoucher.Delete
     ''' <remarks></remarks>
 
     Private Function UpdateDrCrClosingBalanceInSQL(ByVal Amt As Decimal, ByVal LedgerID As Integer, ByVal IsDeemedPositive As Boolean) As String
-        Dim queryString As String = ""
-
-        Return queryString
+        Return ""
     End Function
 
     Private Function SaveExportDetailsInSQL() As String
-        Dim queryString As String = ""
-
-        Return queryString
+        Return ""
     End Function
 
     Private Function SaveExciseRulesInSQL() As String
-        Dim queryString As String = ""
-
-        Return queryString
+        Return ""
     End Function
 
     Private Function UpdateVouchersCommissionAmountInSQL(ByVal VouchersID As Integer) As String
-        Dim queryString As String = ""
-
-
-        Return queryString
+        Return ""
     End Function
 
 #End Region

@@ -24,12 +24,10 @@ Public Class ConversionCurrencyParser
 #End Region
 
     Private Function GetPattern() As String
-        Dim mPattern As String
         ' There are no separators, and every part is optional or can match empty text, so Match
         ' always succeeds, at position 0 if need be. For "USD 100", Symbol1 is "USD" and Value1 is
         ' empty because the space stops it.
-        mPattern = _Slash & _Symbol1 & _Value1 & _Symbol2 & _Value2
-        Return mPattern
+        Return _Slash & _Symbol1 & _Value1 & _Symbol2 & _Value2
     End Function
 
     ''' <summary>
@@ -120,11 +118,11 @@ Public Class ConversionCurrencyParser
         Dim dConvRate As Decimal
         Dim retstr As String
 
-        Dim retStr2 As String
+        Dim exchangeRateText As String
         If sBaseAmount.Length <> 0 Then
-            sTempBaseSign = CStr(Me.mBaseCurrencyName)
+            sTempBaseSign = Me.mBaseCurrencyName
             sTempBaseAmount = CStr(Me.ForExConvAmount)
-            sTempForeignSign = CStr(Me.mForExCurrencyName)
+            sTempForeignSign = Me.mForExCurrencyName
             ' The ratio of the two parsed amounts: 7500 and 100 give 75. A zero foreign amount
             ' throws DivideByZeroException.
             sTempForeignAmount = CStr(Me.BaseConvAmount / Me.ForExConvAmount)
@@ -132,17 +130,17 @@ Public Class ConversionCurrencyParser
             ' Prints the base amount and name, the ratio, the foreign name and the rate.
             retstr = sTempBaseAmount & " " & sTempBaseSign & " = " & sTempForeignAmount & " " & sTempForeignSign & " @ " & Me.mConvertionRate
         ElseIf sBaseAmount.Length = 0 Then
-            sTempBaseSign = CStr(Me.mBaseCurrencyName)
+            sTempBaseSign = Me.mBaseCurrencyName
             sTempBaseAmount = CStr(Me.ForExConvAmount)
-            sTempForeignSign = CStr(Me.mForExCurrencyName)
+            sTempForeignSign = Me.mForExCurrencyName
             sTempForeignAmount = CStr(Me.BaseConvAmount / Me.ForExConvAmount)
             dConvRate = Me.mConvertionRate
-            retStr2 = CStr(GetCurrencyExchangeRate())
-            If retStr2 Is Nothing Then
+            exchangeRateText = CStr(GetCurrencyExchangeRate())
+            If exchangeRateText Is Nothing Then
                 Return retstr
             End If
 
-            dConvRate = CType(retStr2, Decimal)
+            dConvRate = CType(exchangeRateText, Decimal)
             sTempForeignAmount = (CType(sTempBaseAmount, Decimal) / dConvRate).ToString
             retstr = Me.mConvertionRate & " " & sTempBaseSign & " " & Me.mBaseCurrencyName & " = " & sTempForeignAmount & " " & sTempForeignSign & " @ " & Me.mConvertionRate
         End If
@@ -286,11 +284,7 @@ Public Class ConversionCurrencyParser
 #End Region
 
     Private Function GetAllCurrency() As DataTable
-        Dim dt As DataTable
-
-        dt = GetDataTable("SELECT * FROM tblCurrency ORDER BY SortOrder ASC")
-
-        Return dt
+        Return GetDataTable("SELECT * FROM tblCurrency ORDER BY SortOrder ASC")
     End Function
 
     ''' <summary>

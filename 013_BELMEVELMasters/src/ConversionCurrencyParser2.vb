@@ -24,9 +24,7 @@ Public Class ConversionCurrencyParser2
 #End Region
 
     Private Function GetPattern() As String
-        Dim mPattern As String
-        mPattern = _Slash & _Symbol1 & _Value1 & _Symbol2 & _Value2
-        Return mPattern
+        Return _Slash & _Symbol1 & _Value1 & _Symbol2 & _Value2
     End Function
 
     Public Sub New(ByVal Str As String, ByVal CurrencyName As String, ByVal IsSuffix As Boolean)
@@ -90,10 +88,9 @@ Public Class ConversionCurrencyParser2
         ' Under VB string comparison a Nothing field equals "", so an unset base amount takes the
         ' ElseIf branch.
         If sBaseAmountStr <> "" Then
-            sTempBaseSign = CStr(Me.mBaseCurrencyName)
+            sTempBaseSign = Me.mBaseCurrencyName
             sTempBaseAmount = CStr(Me.ForExConvAmount)
-            sTempForeignSign = CStr(Me.mForExCurrencyName)
-            'SPEC 6.1 15 Dec 2004
+            sTempForeignSign = Me.mForExCurrencyName
             If BaseConvAmount <> 0 AndAlso ForExConvAmount <> 0 Then
                 sTempForeignAmount = CStr(Me.BaseConvAmount / Me.ForExConvAmount)
             Else

@@ -48,9 +48,7 @@ Public Class CurrencyParser
     Private disposedValue As Boolean
 
     Private Function GetPattern() As String
-        Dim mPattern As String
-        mPattern = _Separator & _Slash & _Equals & _AtTheRate & _Separator & _Symbol1 & _Separator & _Value1 & _Separator & _Symbol2 & _Separator & _Value2 & _Separator & _Symbol3 & _Separator & _Value3 & _Separator & _Symbol4 & _Separator & _Value4
-        Return mPattern
+        Return _Separator & _Slash & _Equals & _AtTheRate & _Separator & _Symbol1 & _Separator & _Value1 & _Separator & _Symbol2 & _Separator & _Value2 & _Separator & _Symbol3 & _Separator & _Value3 & _Separator & _Symbol4 & _Separator & _Value4
     End Function
 
     ''' <summary>
@@ -232,7 +230,7 @@ Public Class CurrencyParser
             tmpBaseCrmAmount = CType(sTempBaseAmount, Decimal) * Math.Round(1 / dConvRate, 2)
             ' Keeps two decimals by cutting toward zero: 1.239 becomes 1.23 and -1.239 becomes
             ' -1.23.
-            tmpBaseCrmAmount = CType(System.Math.Truncate(tmpBaseCrmAmount * 100) / 100, Decimal)
+            tmpBaseCrmAmount = System.Math.Truncate(tmpBaseCrmAmount * 100) / 100
 
             Dim Tempdate As Date = CType(Me.dtExchangeDate.ToString("yyyy/MM/dd"), Date)
             Dim oReadCurrency As New CurrencyLayerDesc.ReadCurrency
@@ -247,7 +245,7 @@ Public Class CurrencyParser
                 tmpForExCrmAmount = CType(sTempBaseAmount, Decimal) * (System.Math.Round(oReadCurrency.STANDARD_RATE, 4))
 
                 'This will truncate ExCrmAmount to 2 precisions
-                tmpForExCrmAmount = CType(System.Math.Truncate(tmpForExCrmAmount * 100) / 100, Decimal)
+                tmpForExCrmAmount = System.Math.Truncate(tmpForExCrmAmount * 100) / 100
 
                 Dim BaseCrmAmountTemp As Decimal
 
@@ -258,9 +256,9 @@ Public Class CurrencyParser
                     sTempBaseSign = Me.mBaseCurrencyName
                     sTempForeignSign = Me.mBaseCurrencyName
                     BaseCrmAmountTemp = CDec(sTempForeignAmount) * CDec(sTempBaseAmount)
-                    BaseCrmAmountTemp = CType(System.Math.Truncate(BaseCrmAmountTemp * 100) / 100, Decimal)
+                    BaseCrmAmountTemp = System.Math.Truncate(BaseCrmAmountTemp * 100) / 100
                     tmpBaseCrmAmount = CType(sTempBaseAmount, Decimal) * oReadCurrency.STANDARD_RATE
-                    tmpBaseCrmAmount = CType(System.Math.Truncate(tmpBaseCrmAmount * 100) / 100, Decimal)
+                    tmpBaseCrmAmount = System.Math.Truncate(tmpBaseCrmAmount * 100) / 100
                     If dConvRate <> oReadCurrency.STANDARD_RATE Then
                         dConvRate = oReadCurrency.STANDARD_RATE
                         dConvRate = Decimal.Parse(dConvRate.ToString("0.00####"))
@@ -276,7 +274,7 @@ Public Class CurrencyParser
                         Else
                             retStr = " @ " & sTempBaseAmount & " " & sTempBaseSign & " " & dConvRate & "" & " -" & sTempForeignAmount & " " & sTempForeignSign
                         End If
-                        BaseCrmAmountTemp = CType(System.Math.Truncate(BaseCrmAmountTemp * 100) / 100, Decimal)
+                        BaseCrmAmountTemp = System.Math.Truncate(BaseCrmAmountTemp * 100) / 100
 
 
                     Else
@@ -318,7 +316,7 @@ Public Class CurrencyParser
                         Else
                             retStr = " @ " & sTempBaseAmount & " " & sTempBaseSign & " " & dConvRate & " " & sTempForeignAmount & " " & sTempForeignSign
                         End If
-                        BaseCrmAmountTemp = CType(System.Math.Truncate(BaseCrmAmountTemp * 100) / 100, Decimal)
+                        BaseCrmAmountTemp = System.Math.Truncate(BaseCrmAmountTemp * 100) / 100
 
 
                     Else
@@ -350,18 +348,18 @@ Public Class CurrencyParser
             sTempForeignSign = Me.mBaseCurrencyName
             sTempForeignAmount = Me.mForeignCurrencyAmount.ToString
             dConvRate = Me.mConvertionRate
-            Dim retstr2 As String
+            Dim exchangeRateText As String
             ' With only a foreign amount, the rate comes from a fresh lookup for the date and
             ' type. The base is the foreign amount times the rate rounded to five decimals: 10 at
             ' 74.123456 uses 74.12346, giving 741.2346.
-            retstr2 = GetCurrencyExchangeRate(Me.dtExchangeDate, Me.ExchangeType)
-            If retstr2 Is Nothing Then
+            exchangeRateText = GetCurrencyExchangeRate(Me.dtExchangeDate, Me.ExchangeType)
+            If exchangeRateText Is Nothing Then
                 'if there is no conversion rate for a given currency no warning prompt
                 Return retStr
 
             End If
 
-            dConvRate = CType(retstr2, Decimal)
+            dConvRate = CType(exchangeRateText, Decimal)
             sTempBaseAmount = (Decimal.Parse(sTempForeignAmount) * Decimal.Parse(dConvRate.ToString("0.00###"))).ToString
             retStr = " @ " & dConvRate.ToString("0.00###") & " " & sTempBaseAmount & " " & sTempForeignSign
         End If
@@ -575,9 +573,7 @@ Public Class CurrencyParser
 #End Region
 
     Private Function GetAllCurrency() As DataTable
-        Dim dt As DataTable
-        dt = GetDataTable("SELECT * FROM tblCurrency ORDER BY SortOrder ASC")
-        Return dt
+        Return GetDataTable("SELECT * FROM tblCurrency ORDER BY SortOrder ASC")
     End Function
 
     ''' <summary>
@@ -617,11 +613,9 @@ Public Class CurrencyParser
     'and forex conversions.incubation class
     Private Function GetCurrencyExchangeRateOLD(ByVal dtExchageDate As DateTime, ByVal type As eTypeOfCurrencyRate) As DataTable
         Dim sql As String
-        Dim dt As DataTable
         sql = "SELECT * FROM tblCurrencyExchangeRate WHERE Exchange_Date = '" & dtExchageDate & "' AND OFC_ID=" & objclsUser.GetobjOfficial.OfficeID & _
               " AND Type_Of_Rate=" & CType(type, Integer)
-        dt = GetDataTable(sql)
-        Return dt
+        Return GetDataTable(sql)
     End Function
     Private Function GetCurrencyExchangeRate(ByVal dtExchageDate As DateTime, ByVal type As eTypeOfCurrencyRate) As Decimal
         Dim sCurrencyId As String

@@ -9,7 +9,7 @@ Public Class FrmAutoUnitOfMeasurement
 
     Dim ds As DataSet
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmAutoUnitOfMeasurement_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If Not Me.VerifySecurity Then Me.AccessDenied()
         Cursor = Cursors.AppStarting
         InitData()
@@ -109,8 +109,8 @@ Public Class FrmAutoUnitOfMeasurement
     End Sub
 
     Private Sub tlAccounts_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tlAccounts.KeyDown
-        ' Key code 32 is Space with no modifiers.
-        If e.KeyData = 32 AndAlso tlAccounts.FocusedNode IsNot Nothing Then
+        ' Space with no modifiers.
+        If e.KeyData = Keys.Space AndAlso tlAccounts.FocusedNode IsNot Nothing Then
             SetCheckedNode(tlAccounts.FocusedNode)
         End If
     End Sub

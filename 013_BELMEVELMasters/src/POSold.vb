@@ -70,7 +70,7 @@ Friend Class TotalsPanel1
     Inherits System.Windows.Forms.Panel
 
     Private mGrd As Syncfusion.Windows.Forms.Grid.GridControl
-    Private mHt As Hashtable
+    Private mColumnValues As Hashtable
     Private mStartColor As Color
 
     Public Sub New()
@@ -108,17 +108,17 @@ Friend Class TotalsPanel1
     ''' </summary>
     Default Public Property Item(ByVal colIndex As Integer) As String
         Get
-            If mHt Is Nothing Then
+            If mColumnValues Is Nothing Then
                 Return ""
             End If
-            Return mHt(colIndex)
+            Return mColumnValues(colIndex)
         End Get
         Set(ByVal value As String)
-            If mHt Is Nothing Then
-                mHt = New Hashtable
+            If mColumnValues Is Nothing Then
+                mColumnValues = New Hashtable
             End If
 
-            mHt(colIndex) = value
+            mColumnValues(colIndex) = value
 
         End Set
     End Property
@@ -127,7 +127,7 @@ Friend Class TotalsPanel1
     ''' Three brushes over the client area, at 315, 320 and 325 degrees, blend DarkGray to
     ''' Aquamarine, Aquamarine to PowderBlue, and PowderBlue back to DarkGray.
     ''' </summary>
-    Private Sub TotalsPanel_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+    Private Sub TotalsPanel1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
 
         Dim g As Graphics = e.Graphics
         Dim c1 As Color = Color.DarkGray

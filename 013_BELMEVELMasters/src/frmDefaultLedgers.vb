@@ -61,8 +61,7 @@ Partial Friend Class frmDefaultLedgers
     Private isInvalidData As Boolean
     Private Const TOTAL As Integer = 100
     ''' <summary>
-    ''' First entry row. GetTotal and GetTotalPercentage start their loops at a literal 4, so a
-    ''' change here has to be carried into those loops.
+    ''' First entry row. GetTotal and GetTotalPercentage start their loops here.
     ''' </summary>
     Private Const iStartRow As Integer = 4
 
@@ -71,9 +70,7 @@ Partial Friend Class frmDefaultLedgers
 
 #Region "Enumerations"
     ''' <summary>
-    ''' Column numbers used in both grd and grd1. GetTotal reads column 6 and CheckPerDataInGrid
-    ''' reads column 5 by number. Those stand for Percentage and VatClass, so renumbering here must
-    ''' be carried into those literals.
+    ''' Column numbers used in both grd and grd1.
     ''' </summary>
     Private Enum ECOL
         ID = 3
@@ -315,11 +312,11 @@ Partial Friend Class frmDefaultLedgers
         ' holding 40, 30 and 20, with row 5 being changed to 50, give 40 + 50 + 20 = 110.
         Dim totalPercentage As Decimal = 0
 
-        For index As Integer = 4 To g.RowCount
+        For index As Integer = iStartRow To g.RowCount
             If rowIndex <> index Then
 
                 ' The stored text may carry a percent sign, so it is stripped before adding.
-                totalPercentage += g.GetCellValue(index, 6).RemovePercentageSign()
+                totalPercentage += g.GetCellValue(index, ECOL.Percentage).RemovePercentageSign()
 
             Else
 
@@ -372,7 +369,7 @@ Partial Friend Class frmDefaultLedgers
                     ShowErrorMessage("Empty Value not allowed for Percentage")
                     Exit Function
                 End If
-                Trim(.GetCellText(j, 5))
+                Trim(.GetCellText(j, ECOL.VatClass))
             Next
         End With
         Return True
@@ -415,7 +412,7 @@ Partial Friend Class frmDefaultLedgers
         ' stripped.
         Dim total As Decimal = 0
 
-        For index As Integer = 4 To g.RowCount
+        For index As Integer = iStartRow To g.RowCount
             If rowIndex <> index Then
                 total += g.GetCellValue(index, ECOL.PERCENTAGE) 'Value
             Else

@@ -42,8 +42,7 @@ Partial Public Class frmItemAllocation
     Private Const iStartRow As Integer = 4
     Private BaseUnitDecimalPlaces As Integer
     ''' <summary>
-    ''' Column indexes into grd. Literal column numbers used elsewhere in this form match these
-    ''' values, so 2 is Extra and 3 is Godown.
+    ''' Column indexes into grd.
     ''' </summary>
     Private Enum ITEM_ECOL
         Extra = 2
@@ -86,7 +85,7 @@ End Structure
     ''' Hides the form first. TAB is cleared after the Try, so it is reset even if setting
     ''' eventCancel or SuppressEscape throws.
     ''' </summary>
-    Private Sub frmItemAllocationNEW_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub frmItemAllocation_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Me.Hide()
         Try
 
@@ -110,7 +109,7 @@ End Structure
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     ''' -----------------------------------------------------------------
-    Private Sub frmItemAllocationNEW_Accept(ByVal sender As Object, ByRef e As System.ComponentModel.CancelEventArgs) Handles MyBase.Accept
+    Private Sub frmItemAllocation_Accept(ByVal sender As Object, ByRef e As System.ComponentModel.CancelEventArgs) Handles MyBase.Accept
         Try
             ' AcceptScreen may set e.Cancel. The copies into columns 2 (Extra) and 3 (Godown) run
             ' only when the accept still stands.
@@ -572,7 +571,7 @@ End Structure
                 ' Grid row iRow maps to dtUnits row iRow - 1. A unit of a single space blanks the
                 ' Extra column and skips all styling below, including the dates.
                 If dtUnits.Rows(iRow - 1).Item("Units") = " " Then
-                    grd.Item(iRow, 2) = ""
+                    grd.Item(iRow, ITEM_ECOL.Extra) = ""
                     Exit Sub
                 End If
             End If

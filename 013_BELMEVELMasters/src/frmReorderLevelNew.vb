@@ -9,7 +9,7 @@ Partial Public Class frmReorderLevelNew
     ''' row-to-ID entries into it. Its columns are added as ID then Row, and the positional Rows.Add
     ''' calls in FillData rely on that order.
     ''' </summary>
-    Private Sub frmReorderLevel_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub frmReorderLevelNew_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         dtID = New DataTable()
         dtID.Columns.Add("ID")
         dtID.Columns.Add("Row")
@@ -24,7 +24,7 @@ Partial Public Class frmReorderLevelNew
     ''' Runs the same permission checks as Load, after AddTaskItems, then moves focus to the group
     ''' selector.
     ''' </summary>
-    Private Sub frmReorderLevel_InsertCommonTasks(ByVal sender As Object) Handles MyBase.InsertCommonTasks
+    Private Sub frmReorderLevelNew_InsertCommonTasks(ByVal sender As Object) Handles MyBase.InsertCommonTasks
         AddTaskItems()
         HasPermissionToDelete()
         HasPermissionToSave()
@@ -35,7 +35,7 @@ Partial Public Class frmReorderLevelNew
     End Sub
 
     'Performs the action according to the Common Task Item selected from the Common Task Pane
-    Private Sub frmReorderLevel_CommonTasksItemClicked(ByVal tag As String) Handles MyBase.CommonTasksItemClicked
+    Private Sub frmReorderLevelNew_CommonTasksItemClicked(ByVal tag As String) Handles MyBase.CommonTasksItemClicked
         ' Tags other than these seven are ignored.
         Select Case tag
             Case "Save"
@@ -243,7 +243,7 @@ Partial Public Class frmReorderLevelNew
     ''' <summary>
     ''' Values run Name=3, Unit=4, ConsumptionText=5, Period=6, PeriodType=7, PriorityText=8,
     ''' Priority=9, RoundingMethod=10, RoundingLimit=11. Inserting a member shifts every later
-    ''' column, the column count in GridLoad and the literal 6 in FillData.
+    ''' column and the column count in GridLoad.
     ''' </summary>
     Private Enum ECOL
         Name = 3
@@ -542,13 +542,13 @@ Partial Public Class frmReorderLevelNew
 
                     ''For Reorder Level
                     grd.ResumeLayout()
-                    ' Column 6 is ECOL.Period, and a zero period ID shows as blank. A null in this
+                    ' A zero period ID shows as blank in the ECOL.Period column. A null in this
                     ' or the other ID columns makes CInt throw, and the catch below then stops
                     ' filling the remaining items.
                     If CInt(dr("Per_PeriodID")) = 0 Then
-                        grd.SetCellValue(dRowR, 6, "")
+                        grd.SetCellValue(dRowR, ECOL.Period, "")
                     Else
-                        grd.SetCellValue(dRowR, 6, dr("Per_PeriodName"))
+                        grd.SetCellValue(dRowR, ECOL.Period, dr("Per_PeriodName"))
                     End If
 
 

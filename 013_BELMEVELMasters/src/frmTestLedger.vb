@@ -413,7 +413,7 @@ Partial Public Class frmTestLedger
     ''' focused control.
     ''' </summary>
     Private Sub frmTestLedger_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-        If (e.KeyCode = Keys.X Or e.KeyCode = Keys.D) AndAlso e.Control = True AndAlso e.KeyCode <> 0 Then
+        If (e.KeyCode = Keys.X Or e.KeyCode = Keys.D) AndAlso e.Control = True AndAlso e.KeyCode <> Keys.None Then
             Me.Text = "Ledger"
             Me.Tag = cWindowMode.wmWindowNew
         End If
@@ -836,15 +836,15 @@ Partial Public Class frmTestLedger
     ''' </summary>
     Public Function SaveImplementation() As Boolean
 
-        Dim temp As String
+        Dim existingName As String
         If txtName.Text.Trim() = "" Then
             ShowRequiredFieldErrorBalloon(txtName)
             txtName.Focus()
             Return False
         End If
         If (ledger.Name <> txtName.Text) Then
-            temp = New DBMisc().ExecuteQueryReturnField("SELECT Name FROM Ledger WHERE Name = @p0", txtName.Text)
-            If Not temp Is Nothing Then
+            existingName = New DBMisc().ExecuteQueryReturnField("SELECT Name FROM Ledger WHERE Name = @p0", txtName.Text)
+            If Not existingName Is Nothing Then
                 txtName.Focus()
                 Return False
             End If
