@@ -408,7 +408,7 @@ Partial Public Class frmTestLedger
     End Sub
 
     ''' <summary>
-    ''' 88 and 68 are Keys.X and Keys.D, so Ctrl+X or Ctrl+D resets the title to Ledger and marks
+    ''' Ctrl+X or Ctrl+D resets the title to Ledger and marks
     ''' the window as new. KeyPreview is on in the designer, so these keys reach the form before the
     ''' focused control.
     ''' </summary>
