@@ -266,7 +266,7 @@ Imports BELMEVEL.Reports.Collection.BalanceSheet
             'Should get FIRST totals.
             If row.bShowInLeftColumn <= True Then
                 'Can be a problem with adding up totals for non-summing rows.
-                dTotals(row.positionGroup - 1) = dTotals(row.positionGroup - 1) + CDec(row.ColByGroup(0).Value)
+                dTotals(row.positionGroup - 1) = dTotals(row.positionGroup - 1) + row.ColByGroup(0).Value
             End If
         Next
 
@@ -282,7 +282,7 @@ Imports BELMEVEL.Reports.Collection.BalanceSheet
     Public Function GetFinalTotal() As Decimal
 
 
-        Return CDec(Me.Data.Rows.LastTotal().ColByGroup(0).Value)
+        Return Me.Data.Rows.LastTotal().ColByGroup(0).Value
 
     End Function
 
@@ -303,7 +303,7 @@ Imports BELMEVEL.Reports.Collection.BalanceSheet
         'Grab the Grand Total of each row 
         For Each row In Me.Data.Rows
             'Can be a problem with adding up totals for non-summing rows.
-            dTotals(row.positionGroup - 1) = dTotals(row.positionGroup - 1) + CDec(row.ColByGroup(0).Value)
+            dTotals(row.positionGroup - 1) = dTotals(row.positionGroup - 1) + row.ColByGroup(0).Value
         Next
 
         'Returns the total(s) per column

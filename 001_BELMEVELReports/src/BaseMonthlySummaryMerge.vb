@@ -127,7 +127,7 @@ Public MustInherit Class BaseMonthlySummaryMerge
 
         ' First column-group value of the last total row. CDec throws when that value is not
         ' numeric.
-        Return CDec(Me.Data.MonthlyRows.LastTotal().ColByGroup(0).Value)
+        Return Me.Data.MonthlyRows.LastTotal().ColByGroup(0).Value
 
     End Function
 

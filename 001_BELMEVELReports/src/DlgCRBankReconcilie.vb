@@ -53,18 +53,18 @@ Partial Public Class DlgCRBankReconcilie
     Public Sub UpdateReportParameters() Implements IReportCustomizeDialog.UpdateReportParameters
         Me.DisplayOptions.ShowNarration = ChkNarration.Checked
         Me.DisplayOptions.Reconcilie = ChkReconcilie.Checked
-        Me.DisplayOptions.DayBookAccKey = CStr(CType(Me.CboLedger.SelectedItem, BELMEVEL.UI.Controls.AcKeyTextPair)?.Key)
+        Me.DisplayOptions.DayBookAccKey = CType(Me.CboLedger.SelectedItem, BELMEVEL.UI.Controls.AcKeyTextPair)?.Key
         ' For any ledger but the first, both flags come from Enabled, which
         ' CboLedger_SelectedIndexChanged sets False, so both are saved as False; the assignments
         ' above only stand for the first ledger.
         If Me.CboLedger.SelectedIndex = 0 Then
             Me.DisplayOptions.ShowNarration = ChkNarration.Checked
             Me.DisplayOptions.Reconcilie = ChkReconcilie.Checked
-            Me.DisplayOptions.DayBookAccKey = CStr(CType(Me.CboLedger.SelectedItem, BELMEVEL.UI.Controls.AcKeyTextPair)?.Key)
+            Me.DisplayOptions.DayBookAccKey = CType(Me.CboLedger.SelectedItem, BELMEVEL.UI.Controls.AcKeyTextPair)?.Key
         Else
             Me.DisplayOptions.ShowNarration = ChkNarration.Enabled
             Me.DisplayOptions.Reconcilie = ChkReconcilie.Enabled
-            Me.DisplayOptions.DayBookAccKey = CStr(CType(Me.CboLedger.SelectedItem, BELMEVEL.UI.Controls.AcKeyTextPair)?.Key)
+            Me.DisplayOptions.DayBookAccKey = CType(Me.CboLedger.SelectedItem, BELMEVEL.UI.Controls.AcKeyTextPair)?.Key
         End If
     End Sub
 #End Region

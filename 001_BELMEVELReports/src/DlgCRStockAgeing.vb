@@ -109,7 +109,7 @@ Partial Public Class DlgCRStockAgeing
         Dim dt As DataTable = dm.Fill()
         If (dt.Rows.Count > 0) Then
             For index As Integer = 0 To dt.Rows.Count - 1
-                cboAgeingStyle.AddItem(CStr(dt.Rows(index)("AgeingName").ToString), dt.Rows(index)("StyleID"))
+                cboAgeingStyle.AddItem(dt.Rows(index)("AgeingName").ToString, dt.Rows(index)("StyleID"))
             Next
             ' The first style is selected only when the query returns rows. Otherwise the combo
             ' stays empty.

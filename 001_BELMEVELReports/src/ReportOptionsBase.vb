@@ -79,7 +79,7 @@ Public Class ReportOptionsBase
 			' The stored value works as a key, not as the factor returned. It is truncated to
 			' Int32, located in ScaleFactorArray, and the ScaleFactorList entry at that index
 			' is returned. Values outside the Int32 range throw OverflowException.
-			Return (CDec(ScaleFactorList(ScaleFactorArray.IndexOf(Decimal.ToInt32(Me.mScaleFactor))))) ' Default Scale Factor
+			Return (ScaleFactorList(ScaleFactorArray.IndexOf(Decimal.ToInt32(Me.mScaleFactor)))) ' Default Scale Factor
 		End Get
 		Set(ByVal Value As Decimal)
 			Me.mScaleFactor = Value

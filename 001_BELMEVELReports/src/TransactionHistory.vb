@@ -59,8 +59,8 @@ Imports DRADEREL
                     If Not (.RefType = references.OnAccount Or .RefType = references.Advance) Then
                         For i = 0 To .Items.Count - 1
 
-                            If Not BELMEVELVouchers.IsUsed(CType(.Items(i), Item).RefNumber, CInt(ClauseType.Outstanding), v.VoucherTypeAbbrevation, .RefType) = 0 Then
-                                Outstanding = OutstandingPaymentReceipt(CType(.Items(i), Item).RefNumber, .ChequeLedgerID)
+                            If Not BELMEVELVouchers.IsUsed(.Items(i).RefNumber, CInt(ClauseType.Outstanding), v.VoucherTypeAbbrevation, .RefType) = 0 Then
+                                Outstanding = OutstandingPaymentReceipt(.Items(i).RefNumber, .ChequeLedgerID)
                                 Exit For
                             End If
                         Next
@@ -69,11 +69,11 @@ Imports DRADEREL
 
             Case ClauseType.Sales_Order, ClauseType.Purchase_Order
                 With CType(v, DRADEREL.GeneralVoucher)
-                    If CType(.Items(0), Item).RefNumber IsNot Nothing Then
+                    If .Items(0).RefNumber IsNot Nothing Then
                         Dim bIsSalesOrder As Boolean
                         bIsSalesOrder = (v.VoucherTypeID = ClauseType.Sales_Order)
-                        Dim sales As New BELMEVELVouchers.Sales(CType(.Items(0), Item).RefNumber, CType(.Items(0), Item).StockItemID)
-                        Outstanding = SalePurchaseOrderOutstanding(sales.Vouchers.RefNo, sales.Items.Stockitemid, CType(.Items(0), Item).StockItemName, bIsSalesOrder)
+                        Dim sales As New BELMEVELVouchers.Sales(.Items(0).RefNumber, .Items(0).StockItemID)
+                        Outstanding = SalePurchaseOrderOutstanding(sales.Vouchers.RefNo, sales.Items.Stockitemid, .Items(0).StockItemName, bIsSalesOrder)
                     End If
                 End With
 
