@@ -350,8 +350,8 @@ Partial Friend Class frmEmployeeMaster : Inherits MasterBaseNew : Implements IDa
         ' All stored class rows for the employee are deleted and the whole grid is written again.
         ' The stored history then matches the grid exactly, and rows removed from the grid
         ' disappear from storage.
-        Me.classDtlsView.DeleteByEmployeeID(CInt(e.ID))
-        Me.classDtlsView.SaveData(classGrid.Grid, CInt(e.ID))
+        Me.classDtlsView.DeleteByEmployeeID(e.ID)
+        Me.classDtlsView.SaveData(classGrid.Grid, e.ID)
     End Sub
 
     Private Sub FillAllOtherCombos()

@@ -249,7 +249,7 @@ Public Class frmHolidayCalender
                     holidayView.Mode = "INSERT"
                     holidayView.IsCompanyHoliday = 1
                     ' The holiday date comes from the scheduler selection, not from a text field.
-                    holidayView.HolidayDate = CDate(sControl.SelectionStart)
+                    holidayView.HolidayDate = sControl.SelectionStart
                     holidayView.Description = txtHoliday.Text
                     holidayView.ModifiedDate = Now()
                     holidayView.IsPaidHoliday = chkPaidHoliday.Checked

@@ -111,7 +111,7 @@ Public Class frmPayrollFeatures
             cmd.CommandText = "INSERT INTO tblPayrollFeatures (fldCompanyName, fldDoPF, fldTimeStart, fldTimeFormat, fldCreatedBy, fldCreatedDate) VALUES (" & _
                 AddText(txtCompanyName.Text) & _
                 AddText(CStr(chkPF.Checked)) & _
-                AddText(CStr(dtStartTime.Value.ToShortTimeString)) & _
+                AddText(dtStartTime.Value.ToShortTimeString) & _
                 AddText(CStr(cmdTimeFormat.SelectedItem)) & _
                 AddText(UtilityLibrary.Utility.CurrentUser) & AddDateTime() & ")"
 
@@ -162,7 +162,7 @@ Public Class frmPayrollFeatures
             cmd.CommandText = "UPDATE tblPayrollFeatures SET" & _
                 " fldCompanyName = " & AddText(txtCompanyName.Text) & _
                 " fldDoPF = " & AddText(CStr(chkPF.Checked)) & _
-                " fldTimeStart = " & AddText(CStr(dtStartTime.Value.ToShortTimeString)) & _
+                " fldTimeStart = " & AddText(dtStartTime.Value.ToShortTimeString) & _
                 " fldTimeFormat = " & AddText(CStr(cmdTimeFormat.SelectedItem)) & _
                 " fldModifiedBy = " & AddText(UtilityLibrary.Utility.CurrentUser) & _
                 " fldModifiedDate = " & AddDateTime()
