@@ -281,7 +281,7 @@ Public Class MyList
 
                     ' Shift-Tab
 
-                    index = (CInt((GetTabStopIndex() + (GetTabStopCount() - 1))) Mod (GetTabStopCount()))
+                    index = ((GetTabStopIndex() + (GetTabStopCount() - 1)) Mod (GetTabStopCount()))
                     row = DirectCast(InternalGetRow(GetTabStopIndex()), BaseRow)
 
                     Dim iRowIndex As Integer = 0
