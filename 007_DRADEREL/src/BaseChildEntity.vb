@@ -68,7 +68,7 @@
     Public Sub New(ByVal view As BaseView)
         MyBase.New()
         MyBase.baseView = view
-        dr = CType(baseView, BaseView).CreateRow
+        dr = baseView.CreateRow
 
     End Sub
 

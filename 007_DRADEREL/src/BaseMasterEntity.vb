@@ -15,7 +15,7 @@
     Public Sub New(ByVal _view As BaseView)
         MyBase.New()
         Me.baseView = _view
-        dr = CType(baseView, BaseView).CreateRow
+        dr = baseView.CreateRow
         With baseView
             SetDefault()
             .AcceptChanges()

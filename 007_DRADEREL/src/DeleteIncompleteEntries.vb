@@ -24,7 +24,7 @@ Public Class DeleteIncompleteEntries
             sbVoucherQuery.Append(" group by e.tac_itemTrnLine_PrimaryKey")
             sbVoucherQuery.Append(" order by e.tac_itemTrnLine_PrimaryKey")
 
-            oPOSds = CType(DRADEREL.BaseCache.GetDataFromCacheManager(sbVoucherQuery.ToString), DataSet)
+            oPOSds = DRADEREL.BaseCache.GetDataFromCacheManager(sbVoucherQuery.ToString)
 
             If Not oPOSds Is Nothing Then
 
