@@ -131,7 +131,7 @@ Namespace UI
 #Region "HomePage Common Tasks"
 
         Private Sub xpCommonTasks_ItemClick(ByVal sender As System.Object, ByVal item As Dashboard.Windows.Forms.TaskItem) Handles xpCommonTasks.ItemClick
-            Select Case CStr(item.Tag)
+            Select Case item.Tag
                 Case "Backup"
                     WindowFactory.ShowBackupWindow()
                 Case "Calendar"
