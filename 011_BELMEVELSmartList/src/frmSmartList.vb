@@ -131,7 +131,7 @@ Imports System.IO
 					col.VisibleIndex = colLayout.VisibleIndex
 
 					If colLayout.Width IsNot Nothing Then col.Width = CInt(colLayout.Width)
-					col.Visible = CBool(colLayout.Visible)
+					col.Visible = colLayout.Visible
 
 					col.OptionsColumn.AllowEdit = False
 
