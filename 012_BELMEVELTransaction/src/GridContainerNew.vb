@@ -255,17 +255,17 @@ Partial Public Class GridContainerNew : Implements IDisposable
         Dim template As XmlTemplate
         Dim invoiceTI As TemplateInfo
         'For Custom Page height get values from pretemplate onload
-        invoiceTI = CType(aTi(PAGETI), TemplateInfo)
+        invoiceTI = aTi(PAGETI)
         Dim prec As Integer
         If invoiceTI.TemplateSettings.Exists("precision") Then
             Integer.TryParse(invoiceTI.TemplateSettings("precision").Value, prec)
         Else
-            prec = CStr(UtilityLib.GetAppSettings("vouchernumeric"))
+            prec = UtilityLib.GetAppSettings("vouchernumeric")
         End If
 
         If mvtDetails.AllowDecimal Then
-            If CType(aTi(PRETI), TemplateInfo).TemplateSettings.Exists("numeric") AndAlso CInt(CType(aTi(PRETI), TemplateInfo).TemplateSettings("numeric").Value) > 0 Then
-                prec = CInt(CType(aTi(PRETI), TemplateInfo).TemplateSettings("numeric").Value)
+            If aTi(PRETI).TemplateSettings.Exists("numeric") AndAlso CInt(aTi(PRETI).TemplateSettings("numeric").Value) > 0 Then
+                prec = CInt(aTi(PRETI).TemplateSettings("numeric").Value)
             End If
             'For direct Print we should not set landscape and Portrait
             If mht("pagesize").ToString <> "" Then
@@ -279,28 +279,28 @@ Partial Public Class GridContainerNew : Implements IDisposable
         End If
 
 
-        Options.displayqty = Not (CType(aTi(DTI), TemplateInfo)("DisplayQuantity").Value = "0")
-        Options.valuation = CInt(CType(aTi(DTI), TemplateInfo)("Valuation").Value)
-        Options.altqtydisp = CInt(CType(aTi(DTI), TemplateInfo)("AltQtyDisp").Value)
-        Options.ShowActualBilled = (CType(aTi(DTI), TemplateInfo)("ShowActualBilled").Value <> "0")
-        Options.Precision = CInt(CType(aTi(DTI), TemplateInfo)("Precision").Value)
+        Options.displayqty = Not (aTi(DTI)("DisplayQuantity").Value = "0")
+        Options.valuation = CInt(aTi(DTI)("Valuation").Value)
+        Options.altqtydisp = CInt(aTi(DTI)("AltQtyDisp").Value)
+        Options.ShowActualBilled = (aTi(DTI)("ShowActualBilled").Value <> "0")
+        Options.Precision = CInt(aTi(DTI)("Precision").Value)
         Options.Numeric = prec
-        Options.hideUnderline = CStr(CType(aTi(DTI), TemplateInfo)("HideUnderline").Value)
-        Options.bShowZeroAmount = CStr(CType(aTi(DTI), TemplateInfo)("ShowZeroAmountFields").Value) Or mvtDetails.PrintZeroAmount
-        Options.bShowZeroQty = CStr(CType(aTi(DTI), TemplateInfo)("ShowZeroQtyFields").Value) Or mvtDetails.PrintZeroQty
-        If CType(aTi(DTI), TemplateInfo)("PrintZoom").Value <> "" Then
-            pd.DefaultPageSettings.PrinterResolution.X = CInt(CType(aTi(DTI), TemplateInfo)("PrintZoom").Value)
-            pd.DefaultPageSettings.PrinterResolution.Y = CInt(CType(aTi(DTI), TemplateInfo)("PrintZoom").Value)
+        Options.hideUnderline = CStr(aTi(DTI)("HideUnderline").Value)
+        Options.bShowZeroAmount = CStr(aTi(DTI)("ShowZeroAmountFields").Value) Or mvtDetails.PrintZeroAmount
+        Options.bShowZeroQty = CStr(aTi(DTI)("ShowZeroQtyFields").Value) Or mvtDetails.PrintZeroQty
+        If aTi(DTI)("PrintZoom").Value <> "" Then
+            pd.DefaultPageSettings.PrinterResolution.X = CInt(aTi(DTI)("PrintZoom").Value)
+            pd.DefaultPageSettings.PrinterResolution.Y = CInt(aTi(DTI)("PrintZoom").Value)
         End If
 
 
-        GridSvg = HeaderX(CType(aTi(HTI), TemplateInfo)("SVGTemplate").Value)
+        GridSvg = HeaderX(aTi(HTI)("SVGTemplate").Value)
         mSVGWidth = gridControl3.Width
-        ti = CType(aTi(CTI), TemplateInfo)
-        template = New XmlTemplate(gridControl3, CType(aTi(CTI), TemplateInfo)("SVGTemplate").Value, mvtDetails)
+        ti = aTi(CTI)
+        template = New XmlTemplate(gridControl3, aTi(CTI)("SVGTemplate").Value, mvtDetails)
         template.ProcessRows()
 
-        GridSvg = FooterX(CType(aTi(FTI), TemplateInfo)("SVGTemplate").Value)
+        GridSvg = FooterX(aTi(FTI)("SVGTemplate").Value)
     End Sub
 
     Private Sub ApplyTemplatesEorExtraCopies(ByVal info As TemplateInfo)
@@ -311,17 +311,17 @@ Partial Public Class GridContainerNew : Implements IDisposable
 
     Private Sub ApplyVoucherForDirectPrint()
         Dim invoiceTI As TemplateInfo
-        invoiceTI = CType(aTi(PAGETI), TemplateInfo)
+        invoiceTI = aTi(PAGETI)
         Dim prec As Integer
         If invoiceTI.TemplateSettings.Exists("precision") Then
             Integer.TryParse(invoiceTI.TemplateSettings("precision").Value, prec)
         Else
-            prec = CStr(UtilityLib.GetAppSettings("vouchernumeric"))
+            prec = UtilityLib.GetAppSettings("vouchernumeric")
         End If
 
         If mvtDetails.AllowDecimal Then
-            If CType(aTi(PRETI), TemplateInfo).TemplateSettings.Exists("numeric") AndAlso CInt(CType(aTi(PRETI), TemplateInfo).TemplateSettings("numeric").Value) > 0 Then
-                prec = CInt(CType(aTi(PRETI), TemplateInfo).TemplateSettings("numeric").Value)
+            If aTi(PRETI).TemplateSettings.Exists("numeric") AndAlso CInt(aTi(PRETI).TemplateSettings("numeric").Value) > 0 Then
+                prec = CInt(aTi(PRETI).TemplateSettings("numeric").Value)
             End If
             If (mht.ContainsKey("orientation")) Then
             End If
@@ -334,15 +334,15 @@ Partial Public Class GridContainerNew : Implements IDisposable
             End If
         End If
 
-        Options.displayqty = Not (CType(aTi(DTI), TemplateInfo)("DisplayQuantity").Value = "0")
-        Options.valuation = CInt(CType(aTi(DTI), TemplateInfo)("Valuation").Value)
-        Options.altqtydisp = CInt(CType(aTi(DTI), TemplateInfo)("AltQtyDisp").Value)
-        Options.ShowActualBilled = (CType(aTi(DTI), TemplateInfo)("ShowActualBilled").Value <> "0")
-        Options.Precision = CInt(CType(aTi(DTI), TemplateInfo)("Precision").Value)
+        Options.displayqty = Not (aTi(DTI)("DisplayQuantity").Value = "0")
+        Options.valuation = CInt(aTi(DTI)("Valuation").Value)
+        Options.altqtydisp = CInt(aTi(DTI)("AltQtyDisp").Value)
+        Options.ShowActualBilled = (aTi(DTI)("ShowActualBilled").Value <> "0")
+        Options.Precision = CInt(aTi(DTI)("Precision").Value)
         Options.Numeric = prec
-        Options.hideUnderline = CStr(CType(aTi(DTI), TemplateInfo)("HideUnderline").Value)
-        Options.bShowZeroAmount = CStr(CType(aTi(DTI), TemplateInfo)("ShowZeroAmountFields").Value) Or mvtDetails.PrintZeroAmount
-        Options.bShowZeroQty = CStr(CType(aTi(DTI), TemplateInfo)("ShowZeroQtyFields").Value) Or mvtDetails.PrintZeroQty
+        Options.hideUnderline = CStr(aTi(DTI)("HideUnderline").Value)
+        Options.bShowZeroAmount = CStr(aTi(DTI)("ShowZeroAmountFields").Value) Or mvtDetails.PrintZeroAmount
+        Options.bShowZeroQty = CStr(aTi(DTI)("ShowZeroQtyFields").Value) Or mvtDetails.PrintZeroQty
     End Sub
 
     Public Sub DirectPrint(Optional ByVal bHasCalledAfterSave As Boolean = False)
@@ -392,15 +392,15 @@ Partial Public Class GridContainerNew : Implements IDisposable
         Dim ti As TemplateInfo
 
         Dim template As XmlTemplate
-        GridSvg = HeaderX(CType(aTi(HTI), TemplateInfo)("SVGTemplate").Value)
+        GridSvg = HeaderX(aTi(HTI)("SVGTemplate").Value)
         mSVGWidth = gridControl3.Width
-        ti = CType(aTi(CTI), TemplateInfo)
+        ti = aTi(CTI)
         'For Splitting Custom template new code.
-        template = New XmlTemplate(gridControl3, CType(aTi(CTI), TemplateInfo)("SVGTemplate").Value, mvtDetails)
+        template = New XmlTemplate(gridControl3, aTi(CTI)("SVGTemplate").Value, mvtDetails)
 
         template.ProcessRows()
 
-        GridSvg = FooterX(CType(aTi(FTI), TemplateInfo)("SVGTemplate").Value)
+        GridSvg = FooterX(aTi(FTI)("SVGTemplate").Value)
 
         LoadData()
     End Sub
@@ -434,7 +434,7 @@ Partial Public Class GridContainerNew : Implements IDisposable
 
                 Dim path As String
 
-                invoice = CType(aTi(VTI), TemplateInfo)("voucher").Value
+                invoice = aTi(VTI)("voucher").Value
                 grd.InvalidateGrid()
                 Return grd.ControlText
             Catch ex As Exception
@@ -515,17 +515,17 @@ Partial Public Class GridContainerNew : Implements IDisposable
         Dim res As DialogResult
         Dim invoiceTI As TemplateInfo
         'For Custom Page height get values from pretemplate onload
-        invoiceTI = CType(aTi(PAGETI), TemplateInfo)
+        invoiceTI = aTi(PAGETI)
         Dim prec As Integer
         If invoiceTI.TemplateSettings.Exists("precision") Then
             Integer.TryParse(invoiceTI.TemplateSettings("precision").Value, prec)
         Else
-            prec = CStr(UtilityLib.GetAppSettings("vouchernumeric"))
+            prec = UtilityLib.GetAppSettings("vouchernumeric")
         End If
 
         If mvtDetails.AllowDecimal Then
-            If CType(aTi(PRETI), TemplateInfo).TemplateSettings.Exists("numeric") AndAlso CInt(CType(aTi(PRETI), TemplateInfo).TemplateSettings("numeric").Value) > 0 Then
-                prec = CInt(CType(aTi(PRETI), TemplateInfo).TemplateSettings("numeric").Value)
+            If aTi(PRETI).TemplateSettings.Exists("numeric") AndAlso CInt(aTi(PRETI).TemplateSettings("numeric").Value) > 0 Then
+                prec = CInt(aTi(PRETI).TemplateSettings("numeric").Value)
             End If
             '"portrait/letter Part 0" error happens "Load data" page name should not be same as Page Size(A4/a5/A3/Letter)
             If mht("pagesize").ToString <> "" Then
@@ -538,18 +538,18 @@ Partial Public Class GridContainerNew : Implements IDisposable
         End If
 
 
-        Options.displayqty = Not (CType(aTi(DTI), TemplateInfo)("DisplayQuantity").Value = "0")
-        Options.valuation = CInt(CType(aTi(DTI), TemplateInfo)("Valuation").Value)
-        Options.altqtydisp = CInt(CType(aTi(DTI), TemplateInfo)("AltQtyDisp").Value)
-        Options.ShowActualBilled = (CType(aTi(DTI), TemplateInfo)("ShowActualBilled").Value <> "0")
-        Options.Precision = CInt(CType(aTi(DTI), TemplateInfo)("Precision").Value)
+        Options.displayqty = Not (aTi(DTI)("DisplayQuantity").Value = "0")
+        Options.valuation = CInt(aTi(DTI)("Valuation").Value)
+        Options.altqtydisp = CInt(aTi(DTI)("AltQtyDisp").Value)
+        Options.ShowActualBilled = (aTi(DTI)("ShowActualBilled").Value <> "0")
+        Options.Precision = CInt(aTi(DTI)("Precision").Value)
         Options.Numeric = prec
-        Options.hideUnderline = CStr(CType(aTi(DTI), TemplateInfo)("HideUnderline").Value)
-        Options.bShowZeroAmount = CStr(CType(aTi(DTI), TemplateInfo)("ShowZeroAmountFields").Value) Or mvtDetails.PrintZeroAmount
-        Options.bShowZeroQty = CStr(CType(aTi(DTI), TemplateInfo)("ShowZeroQtyFields").Value) Or mvtDetails.PrintZeroQty
-        If CType(aTi(DTI), TemplateInfo)("PrintZoom").Value <> "" Then
-            pd.DefaultPageSettings.PrinterResolution.X = CInt(CType(aTi(DTI), TemplateInfo)("PrintZoom").Value)
-            pd.DefaultPageSettings.PrinterResolution.Y = CInt(CType(aTi(DTI), TemplateInfo)("PrintZoom").Value)
+        Options.hideUnderline = CStr(aTi(DTI)("HideUnderline").Value)
+        Options.bShowZeroAmount = CStr(aTi(DTI)("ShowZeroAmountFields").Value) Or mvtDetails.PrintZeroAmount
+        Options.bShowZeroQty = CStr(aTi(DTI)("ShowZeroQtyFields").Value) Or mvtDetails.PrintZeroQty
+        If aTi(DTI)("PrintZoom").Value <> "" Then
+            pd.DefaultPageSettings.PrinterResolution.X = CInt(aTi(DTI)("PrintZoom").Value)
+            pd.DefaultPageSettings.PrinterResolution.Y = CInt(aTi(DTI)("PrintZoom").Value)
         End If
 
         Dim grd As Syncfusion.Windows.Forms.Grid.GridControl = gridControl3

@@ -24,7 +24,7 @@ Namespace Global.DRADEREL
             ''' and parentheses-for-negatives switches (0: off).
             ''' </summary>
             Public Overloads Function ToString(ByVal decimals As Integer, ByVal leadingDigit As Integer, ByVal parens As Integer) As String
-                Return FormatNumber(mValue, decimals, CType(If(leadingDigit = 0, TriState.UseDefault, TriState.True), TriState), CType(If(parens = 0, TriState.False, TriState.True), TriState), TriState.False)
+                Return FormatNumber(mValue, decimals, If(leadingDigit = 0, TriState.UseDefault, TriState.True), If(parens = 0, TriState.False, TriState.True), TriState.False)
             End Function
         End Class
     End Class

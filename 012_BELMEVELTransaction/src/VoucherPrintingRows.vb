@@ -322,7 +322,7 @@ Public Class XmlTemplate
         path = UtilityLibForms.UtilityLib.GetAppSettings("VOUCHERPRINT_TEMPLATES")
         doc.Load(path & xml)
 
-        invoice = CType(aTi(VTI), TemplateInfo)("voucher").Value
+        invoice = aTi(VTI)("voucher").Value
     End Sub
     Public Sub New(ByVal grid As GridControl, ByVal filename As String, ByVal b As Boolean)
         grd = grid
@@ -330,7 +330,7 @@ Public Class XmlTemplate
 
         doc.Load(filename)
 
-        invoice = CType(aTi(VTI), TemplateInfo)("voucher").Value
+        invoice = aTi(VTI)("voucher").Value
 
     End Sub
 
@@ -342,7 +342,7 @@ Public Class XmlTemplate
         path = UtilityLibForms.UtilityLib.GetAppSettings("VOUCHERPRINT_TEMPLATES")
         doc.Load(path & xml)
 
-        invoice = CType(aTi(VTI), TemplateInfo)("voucher").Value
+        invoice = aTi(VTI)("voucher").Value
         vtDetails = mVTDetails
 
 

@@ -593,7 +593,7 @@ Err_Handler:
 
         ' For example, a grid 848 wide with columns totalling 658 gives 848 - 658 - 22 = 168,
         ' which is added to column 1. A negative result shrinks that column.
-        freeWidth = CInt(Me.grd.Width - GetTotalColumnWidthOfGrid(Me.grd, iStartCol) - 22)
+        freeWidth = Me.grd.Width - GetTotalColumnWidthOfGrid(Me.grd, iStartCol) - 22
 
         Me.grd.Base.ColWidths(adjustFreeWidthInCol) += freeWidth
 

@@ -267,7 +267,7 @@ Partial Public Class frmPOS
                     AAOfTaxLedger = GetTaxLedgerObject(TaxLedgerRow.MGRID)
                     AAOfItem = GetInventoryObject(ItemRows.MGRID)
                     ' Searching RefLedID into associatedLedger
-                    For Each sublayer1 In CType(If(CType(IIf(TypeOf AAOfTaxLedger.UnitValueBasis Is String, New clsItemLedBuilder(CStr(IIf(TypeOf AAOfTaxLedger.UnitValueBasis Is String, AAOfTaxLedger.UnitValueBasis, Nothing))), Nothing), clsItemLedBuilder).AssociatedLedger Is Nothing, Nothing, New clsItemLedBuilder(CStr(IIf(TypeOf AAOfTaxLedger.UnitValueBasis Is String, AAOfTaxLedger.UnitValueBasis, Nothing))).AssociatedLedger.Item(CInt(IIf(TypeOf CObj(AAOfItem.LedgerID) Is Integer, AAOfItem.LedgerID, Nothing))).SubLayer1), System.Collections.ObjectModel.ReadOnlyCollection(Of clsLedgerItem))
+                    For Each sublayer1 In If(CType(IIf(TypeOf AAOfTaxLedger.UnitValueBasis Is String, New clsItemLedBuilder(CStr(IIf(TypeOf AAOfTaxLedger.UnitValueBasis Is String, AAOfTaxLedger.UnitValueBasis, Nothing))), Nothing), clsItemLedBuilder).AssociatedLedger Is Nothing, Nothing, New clsItemLedBuilder(CStr(IIf(TypeOf AAOfTaxLedger.UnitValueBasis Is String, AAOfTaxLedger.UnitValueBasis, Nothing))).AssociatedLedger.Item(CInt(IIf(TypeOf CObj(AAOfItem.LedgerID) Is Integer, AAOfItem.LedgerID, Nothing))).SubLayer1)
                         ' Math.Abs makes a negative (return) amount give a positive tax base.
                         ' The amount is rounded to CurrencyRoundOffNumber before the
                         ' percentage is applied.
@@ -362,7 +362,7 @@ Partial Public Class frmPOS
             ' Five rows is the tax grid's starting size.
             grd1.RowCount = 5
 
-            FillDefaultAccountingAllocationsList(CType(GetInventoryObject(0), InventoryAllocation))
+            FillDefaultAccountingAllocationsList(GetInventoryObject(0))
 
             txtInvoiceNo.Focus()
             ShowTotal()
@@ -1036,7 +1036,7 @@ Partial Public Class frmPOS
         ' When no "Not Specified" ledger exists under Duties_Taxes, the NTS and STS ledgers
         ' are created. They are billwise when the VAT ledger type is non-zero, normal
         ' otherwise.
-        If Not CBool(LineName_Local("Not Specified", LedgerGroupType.Duties_Taxes)) Then
+        If Not LineName_Local("Not Specified", LedgerGroupType.Duties_Taxes) Then
             CreateLedger_Local(VoucherMaster("NTS"), IIf(LedgerType("VAT") <> 0, clsVchTypes.LedType_Billwise, clsVchTypes.LedType_Normal))
             CreateLedger_Local(VoucherMaster("STS"), IIf(LedgerType("VAT") <> 0, clsVchTypes.LedType_Billwise, clsVchTypes.LedType_Normal))
         End If

@@ -585,7 +585,7 @@ Public Class frmPhysicalStock
     ''' PhysicalStock Nothing. A missing entry list becomes empty so loops over it can run.
     ''' </summary>
     Private Sub GetPhysicalStockObject()
-        PhysicalStock = CType(objVoucher.CreateObject, PhysicalStock)
+        PhysicalStock = objVoucher.CreateObject
         If PhysicalStock Is Nothing Then Exit Sub
         If PhysicalStock.InventoryEntryList Is Nothing Then
             PhysicalStock.InventoryEntryList = New ObjectList(Of InventoryAllocation)

@@ -86,7 +86,7 @@ Partial Friend Class frmServiceTaxBillwiseDetails
 
     Private Function GetBillPendingDatatable(ByVal TaxLedgerId As Integer, ByVal dRow As Integer, ByVal IsDr As Boolean) As DataTable
         Dim LParam As ParamServiceTaxBillWise
-        LParam = CType(Parameters, ParamServiceTaxBillWise)
+        LParam = Parameters
         Return LParam.BillPendingDatatable(TaxLedgerId, dRow, LParam.VouchDate, LParam.IsDr)
 
     End Function
@@ -100,7 +100,7 @@ Partial Friend Class frmServiceTaxBillwiseDetails
         Dim TB As New DRADEREL.TaxBillAllocation
         Dim pendingAmount As Decimal
         Dim billWiseParams As ParamServiceTaxBillWise
-        billWiseParams = CType(Parameters, ParamServiceTaxBillWise)
+        billWiseParams = Parameters
 
         'Pass ZeroId to BillRefID in case of VoucherID is zero
         If Me.grd.Rows(rowIndex).CellChanged = False Then Return Nothing
@@ -184,7 +184,7 @@ Partial Friend Class frmServiceTaxBillwiseDetails
         Dim PendingAmount As Decimal = 0
         Dim isDebit As Boolean
         Dim LParam As ParamServiceTaxBillWise
-        LParam = CType(Parameters, ParamServiceTaxBillWise)
+        LParam = Parameters
 
         isDebit = IIf(LParam.DrCrType = UCase(Trim(Dr)), True, False)
 
@@ -267,7 +267,7 @@ Partial Friend Class frmServiceTaxBillwiseDetails
         Dim tmpTotalCredit As Decimal
         Dim amountToPay As Decimal
         Dim LParam As ParamServiceTaxBillWise
-        LParam = CType(Parameters, ParamServiceTaxBillWise)
+        LParam = Parameters
 
     End Sub
 
@@ -275,7 +275,7 @@ Partial Friend Class frmServiceTaxBillwiseDetails
         'Fill ref. type
         Dim dsSerialNo As New DataSet, m_SerialNo As Integer
         Dim LParam As ParamServiceTaxBillWise
-        LParam = CType(Parameters, ParamServiceTaxBillWise)
+        LParam = Parameters
         'to set label with tax amount
         'here we return the service tax amount, but if cancel order is executed then we return the cess percentage or the new service tax amount against a ledger passed.
         Dim TaxAmount As Decimal = LParam.BalanceTaxAmount

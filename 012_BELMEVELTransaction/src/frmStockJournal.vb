@@ -1237,7 +1237,7 @@ Partial Public Class frmStockJournal
 
         If Me.ActiveControl Is Me.btn_Cancel Then Exit Sub
 
-        Me.Document.BillDate = CDate(Me.DTP_VoucherDate.Value(Me.Document.VoucherType.ApplicableFrom))
+        Me.Document.BillDate = Me.DTP_VoucherDate.Value(Me.Document.VoucherType.ApplicableFrom)
         Me.Document.BillNo = Me.txt_ReferenceNo.Text
 
     End Sub
@@ -1245,7 +1245,7 @@ Partial Public Class frmStockJournal
     Private Sub DTP_VoucherDate_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DTP_VoucherDate.Validated
         If Not IsInEditMode Then GetVoucherNumber(True)
 
-        Me.lbl_DayofWeek.Text = Utilities.DayofWeek(1, CDate(Me.DTP_VoucherDate.Value(Me.Document.VoucherType.ApplicableFrom)))
+        Me.lbl_DayofWeek.Text = Utilities.DayofWeek(1, Me.DTP_VoucherDate.Value(Me.Document.VoucherType.ApplicableFrom))
     End Sub
     Private Sub DTP_VoucherDate_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles DTP_VoucherDate.Validating
         Dim dr As DataRow
@@ -1261,11 +1261,11 @@ Partial Public Class frmStockJournal
 
         result = dr("CurrencySetting")
 
-        Me.lbl_DayofWeek.Text = Utilities.DayofWeek(1, CDate(Me.DTP_VoucherDate.Value(Me.Document.VoucherType.ApplicableFrom)))
-        Me.Document.BillDate = CDate(Me.DTP_VoucherDate.Value(Me.Document.VoucherType.ApplicableFrom))
+        Me.lbl_DayofWeek.Text = Utilities.DayofWeek(1, Me.DTP_VoucherDate.Value(Me.Document.VoucherType.ApplicableFrom))
+        Me.Document.BillDate = Me.DTP_VoucherDate.Value(Me.Document.VoucherType.ApplicableFrom)
         ' Validating the voucher date overwrites the effective date. DTP_Effectivedate has to be
         ' validated after it to keep a different effective date.
-        Me.Document.EffectiveDate = CDate(Me.DTP_VoucherDate.Value(Me.Document.VoucherType.ApplicableFrom))
+        Me.Document.EffectiveDate = Me.DTP_VoucherDate.Value(Me.Document.VoucherType.ApplicableFrom)
 
         If txt_ReferenceNo.Text = String.Empty OrElse (DateCompare(Me.DTP_VoucherDate.Value(Me.Document.VoucherType.ApplicableFrom), Common.ApplicationStartDate) > 0 OrElse DateCompare(Me.DTP_VoucherDate.Value(Me.Document.VoucherType.ApplicableFrom), Common.ApplicationEndDate) < 0) Then
             txt_ReferenceNo.Text = String.Empty
@@ -1276,7 +1276,7 @@ Partial Public Class frmStockJournal
     Private Sub DTP_Effectivedate_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles DTP_Effectivedate.Validating
         If Me.ActiveControl Is Me.btn_Cancel Then Exit Sub
 
-        Me.Document.EffectiveDate = CDate(Me.DTP_Effectivedate.Value(Me.Document.VoucherType.ApplicableFrom))
+        Me.Document.EffectiveDate = Me.DTP_Effectivedate.Value(Me.Document.VoucherType.ApplicableFrom)
     End Sub
     ''' <summary>
     ''' These activation handlers set ActiveGrid to the literal "grd1" or "grd2".
