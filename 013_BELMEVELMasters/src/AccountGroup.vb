@@ -137,14 +137,14 @@ End Interface
                 Case eNoS.NA
                     Select Case CType(Me.ItemForGP, eIfGP)
                         Case eIfGP.Income
-                            Select Case CType(Me.Nature, eNature)
+                            Select Case Me.Nature
                                 Case eNature.Liability
                                     Return Client & "_LBI_" & Me.GroupName
                                 Case Else
 
                             End Select
                         Case eIfGP.Expense
-                            Select Case CType(Me.Nature, eNature)
+                            Select Case Me.Nature
                                 Case eNature.Asset
                                     Return Client & "_ASE_" & Me.GroupName
                                 Case Else
@@ -274,7 +274,7 @@ End Interface
     ''' </summary>
     Public Property NetBalancesForReporting() As Boolean Implements IAccountGroup.NetBalancesForReporting
         Get
-            Return CBool(Me.IsDeemedPositive)
+            Return Me.IsDeemedPositive
         End Get
         Set(ByVal Value As Boolean)
             Me.IsDeemedPositive = Value
@@ -358,7 +358,7 @@ End Interface
             Return CType(Me.Parent, IAccountGroup)
         End Get
         Set(ByVal Value As IAccountGroup)
-            Me.Parent = CType(Value, IAccountGroup)
+            Me.Parent = Value
         End Set
 
     End Property
@@ -447,7 +447,7 @@ End Interface
             HasPermissionToSave()
 
             'update child position index and nature 
-            UpdateChildPositionIndexNature(m_sID, CType(Me.Nature, eNature).ToString, Me.PositionIndex)
+            UpdateChildPositionIndexNature(m_sID, Me.Nature.ToString, Me.PositionIndex)
 
             If m_bIsDefault = True Then Throw New Exception("Default item(s) unable to save.")
             'Bcz Of Multi Screen ID Is Used With 4 Digits In Name 
@@ -459,14 +459,14 @@ End Interface
                 Case eNoS.NA
                     Select Case CType(Me.ItemForGP, eIfGP)
                         Case eIfGP.Income
-                            Select Case CType(Me.Nature, eNature)
+                            Select Case Me.Nature
                                 Case eNature.Liability
                                     Id = Client & "_LBI_" & Me.GroupName
                                 Case Else
 
                             End Select
                         Case eIfGP.Expense
-                            Select Case CType(Me.Nature, eNature)
+                            Select Case Me.Nature
                                 Case eNature.Asset
                                     Id = Client & "_ASE_" & Me.GroupName
                                 Case Else

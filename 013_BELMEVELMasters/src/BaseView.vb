@@ -214,7 +214,7 @@ Public MustInherit Class BaseView
                     cb.QuotePrefix = "[" : cb.QuoteSuffix = "]"
                     ' Rows are found by their key: a computed column (a ledger's "Name Of Ledger") keeps its old value in the row after an update.
                     cb.ConflictOption = ConflictOption.OverwriteChanges
-                    da.InsertCommand = CType(cb.GetInsertCommand().Clone(), SqlClient.SqlCommand)
+                    da.InsertCommand = cb.GetInsertCommand().Clone()
                     ' A new record reads its row back, so it takes the key the table gave it.
                     If Not String.IsNullOrEmpty(PrimaryKeyFieldName) Then da.InsertCommand.CommandText &= "; SELECT * FROM [" & TableName & "] WHERE [" & PrimaryKeyFieldName & "] = SCOPE_IDENTITY()" : da.InsertCommand.UpdatedRowSource = UpdateRowSource.FirstReturnedRecord
                     da.UpdateCommand = cb.GetUpdateCommand()

@@ -319,7 +319,7 @@ End Class
             Return CType(MyBase.FieldValue("BillCreditPeriod"), Integer)
         End Get
         Set(ByVal value As Integer)
-            MyBase.SetFieldValue("BillCreditPeriod", CType(value, Integer))
+            MyBase.SetFieldValue("BillCreditPeriod", value)
         End Set
     End Property
 
@@ -334,7 +334,7 @@ End Class
             Return CType(MyBase.FieldValue("CreditLimit"), Decimal)
         End Get
         Set(ByVal value As Decimal)
-            MyBase.SetFieldValue("CreditLimit", CType(value, Decimal))
+            MyBase.SetFieldValue("CreditLimit", value)
         End Set
     End Property
 
@@ -351,7 +351,7 @@ End Class
             Return CType(MyBase.FieldValue("LedgerID"), Integer)
         End Get
         Set(ByVal value As Integer)
-            MyBase.SetFieldValue("LedgerID", CType(value, Integer))
+            MyBase.SetFieldValue("LedgerID", value)
         End Set
     End Property
 

@@ -636,7 +636,7 @@ Public Class CurrencyParser
             End If
         Next
 
-        dConvRate = CType(objclsUser.GetCurrencyExchangeRate(CType(sCurrencyId, Integer), dtExchageDate), Decimal)
+        dConvRate = objclsUser.GetCurrencyExchangeRate(CType(sCurrencyId, Integer), dtExchageDate)
         If CStr(dConvRate) <> "" Then
             GetCurrencyExchangeRate = dConvRate
         End If

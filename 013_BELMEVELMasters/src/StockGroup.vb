@@ -182,7 +182,7 @@ Imports belmevel.Inventory
                ParentGroupID = CONSTANTS.PRIMARY_STOCK_GROUP_ID
                SetColumnValue("RemoteID", CStr(CONSTANTS.PRIMARY_STOCK_GROUP_ID))
            End If
-           ExecuteIDCommand(CType(LastCommand, CommandOperation))
+           ExecuteIDCommand(LastCommand)
            GetResult()
 
            ResetAllEnums()

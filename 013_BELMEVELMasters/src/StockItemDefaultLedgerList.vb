@@ -192,7 +192,7 @@ Public Class StockItemDefaultLedgerList
 #End Region 'IBaseChildEntity Properties and Methods
 #Region "Overriden Methods"
     Protected Overrides Function GetView() As IBaseView
-        Return DirectCast(MyBase.GetView(), IBaseView)
+        Return MyBase.GetView()
     End Function
 #End Region 'Overriden Methods
 #Region "Methods"

@@ -116,7 +116,7 @@ Public Class StockItemExciseManufacturingDetail
 
 #Region "Overriden Methods"
     Protected Overrides Function GetView() As IBaseView
-        Return DirectCast(MyBase.GetView(), IBaseView)
+        Return MyBase.GetView()
     End Function
 #End Region 'Overriden Methods
 

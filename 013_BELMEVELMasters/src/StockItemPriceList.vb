@@ -142,7 +142,7 @@ Public Class StockItemPriceList
     'Name : GetView
     '********************************************************************************
     Protected Overrides Function GetView() As IBaseView
-        Return DirectCast(MyBase.GetView(), IBaseView)
+        Return MyBase.GetView()
     End Function
 #Region "List Of Childs"
     '******************************************************************************************
@@ -308,7 +308,7 @@ Public Class StockItemPriceListDetail
     'Name : GetView
     '********************************************************************************
     Protected Overrides Function GetView() As IBaseView
-        Return DirectCast(MyBase.GetView(), IBaseView)
+        Return MyBase.GetView()
     End Function
 #End Region
 End Class

@@ -70,7 +70,7 @@ Public Class StockItemSubstitute
 #End Region
 #Region "Overriden Methods"
     Protected Overrides Function GetView() As IBaseView
-        Return DirectCast(MyBase.GetView(), IBaseView)
+        Return MyBase.GetView()
     End Function
 #End Region
 #Region "Methods"

@@ -150,7 +150,7 @@ Imports belmevel.BELMEVELDebug
            Else
            LastCommand = CommandOperation.Add
            End If
-           ExecuteIDCommand(CType(LastCommand, CommandOperation))
+           ExecuteIDCommand(LastCommand)
            GetResult()
 
            ResetAllEnums()

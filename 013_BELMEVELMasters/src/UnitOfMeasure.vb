@@ -163,7 +163,7 @@ Imports belmevel.Accounting
                LastCommand = CommandOperation.Add
                SetColumnValue("RemoteID", CStr(LocalID))
            End If
-           ExecuteIDCommand(CType(LastCommand, CommandOperation))
+           ExecuteIDCommand(LastCommand)
            GetResult()
            ResetAllEnums()
            Return True

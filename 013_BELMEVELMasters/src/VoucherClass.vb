@@ -517,15 +517,15 @@ RaiseMessage:
         ' with an Exempt ledger fails, and so does a non-Standard VAT class with a None ledger,
         ' while a Standard class with a None ledger passes. Both nature checks are evaluated,
         ' since Or does not short-circuit.
-        If (VoucherClass.IsVATInput(CType(CType(View.Owner, VoucherClass).Owner, VoucherTypes).VoucherNature) _
-            Or (VoucherClass.IsVATOutput(CType(CType(View.Owner, VoucherClass).Owner, VoucherTypes).VoucherNature))) _
+        If (VoucherClass.IsVATInput(CType(View.Owner, VoucherClass).Owner.VoucherNature) _
+            Or (VoucherClass.IsVATOutput(CType(View.Owner, VoucherClass).Owner.VoucherNature))) _
             AndAlso CType(m_MasterParent, Masters).VATApplicable = True _
-            AndAlso (CType(CType(View.Owner, VoucherClass).Owner, VoucherTypes) _
-                     Is Nothing OrElse Not CType(CType(View.Owner, VoucherClass).Owner, VoucherTypes).IsRetailOrCreditInvoice) _
+            AndAlso (CType(View.Owner, VoucherClass).Owner _
+                     Is Nothing OrElse Not CType(View.Owner, VoucherClass).Owner.IsRetailOrCreditInvoice) _
             AndAlso ((TaxClassification = eTaxClassification.Exempt _
-                        AndAlso CType(CType(View.Owner, VoucherClass).Owner, VoucherTypes).VATClass = eVATClass.Standard) _
+                        AndAlso CType(View.Owner, VoucherClass).Owner.VATClass = eVATClass.Standard) _
             OrElse (TaxClassification = eTaxClassification.None _
-                    AndAlso CType(CType(View.Owner, VoucherClass).Owner, VoucherTypes).VATClass <> eVATClass.Standard)) Then
+                    AndAlso CType(View.Owner, VoucherClass).Owner.VATClass <> eVATClass.Standard)) Then
 
             RaiseEvent CustomError(ErrorMessages.CustomMessage, ErrorMessages.InvalidVATTaxClass)
             Return False

@@ -557,7 +557,7 @@ Imports Extension
     End Sub
 
     Friend Function InternalIsValid() As Boolean
-        Me.CorrectErrors(CInt(Me.View.DataView.ParentVoucherTypeId))
+        Me.CorrectErrors(Me.View.DataView.ParentVoucherTypeId)
         Return Me.mView.DataView.IsValid
     End Function
 

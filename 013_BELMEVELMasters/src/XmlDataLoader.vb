@@ -21,8 +21,8 @@ Public NotInheritable Class XmlDataLoader
     ''' <summary>The tab cycle set for the control of that screen; Nothing when none is set.</summary>
     Public Function GetTabCycleForControl(ByVal controlName As String, ByVal formType As Type) As Object
         If mSettings Is Nothing Then Return Nothing
-        Dim ctl As XElement = (From f In mSettings.Root.Elements("Form") Where CStr(f.@Type) = formType.FullName
-                               From c In f.Elements("Control") Where CStr(c.@Name) = controlName Select c).FirstOrDefault()
+        Dim ctl As XElement = (From f In mSettings.Root.Elements("Form") Where f.@Type = formType.FullName
+                               From c In f.Elements("Control") Where c.@Name = controlName Select c).FirstOrDefault()
         If ctl Is Nothing Then Return Nothing
         Return ctl.@TabCycle
     End Function

@@ -438,7 +438,7 @@ End Structure
         Try
             ' On failure the error is logged and dtGodown keeps its previous value, which is
             ' Nothing at first.
-            dtGodown = CType(TPPI.GetGodowns(New String() {"GodownId", "GstNewId", "Name"}, True, True), DataTable)
+            dtGodown = TPPI.GetGodowns(New String() {"GodownId", "GstNewId", "Name"}, True, True)
 
 
         Catch ex As Exception
