@@ -179,7 +179,7 @@ Public Class DatabaseTests
             f.Show()
             Dim row = DirectCast(f.Controls.Find("numUpDownRow", True).Single(), DevExpress.XtraEditors.SpinEdit)
             Assert.Equal(2, DirectCast(f.Controls.Find("cmbLabelFormat", True).Single(), System.Windows.Forms.ComboBox).Items.Count)
-            Assert.Equal(3D, CDec(row.Value))
+            Assert.Equal(3D, row.Value)
             f.DialogResult = System.Windows.Forms.DialogResult.OK
         End Using
     End Sub
