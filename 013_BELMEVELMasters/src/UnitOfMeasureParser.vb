@@ -12,11 +12,7 @@ Public Class UnitOfMeasureParser
     Private Const _value2 As String = "(?<value2>(-)?(\d+)?(\.)?(\d+)?)"
 
     Public Shared Function Validate(ByVal sUserDate As String) As Boolean
-        Dim bResult As Boolean = True
-
-        bResult = IsValid(sUserDate, _value + _separator + _unit + _separator + "[xX*]" + _value2 + _separator + _unit2)
-
-        Return bResult
+        Return IsValid(sUserDate, _value + _separator + _unit + _separator + "[xX*]" + _value2 + _separator + _unit2)
 
     End Function
 
