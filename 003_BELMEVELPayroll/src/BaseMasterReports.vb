@@ -35,15 +35,15 @@ Partial Friend Class BaseMasterReports
 #End Region
 #Region "flow"
     ''' <summary>
-    ''' Report 0 is the same one the employee links and DrillDown request.
+    ''' The employee report is the same one the employee links and DrillDown request.
     ''' </summary>
     Private Sub UpdateDataSource()
-        rptMaster = PayrollFactory.Instance.GetReport(0)
+        rptMaster = PayrollFactory.Instance.GetReport(MasterEnum.Employee)
         grd.DataSource = rptMaster.GetReport()
     End Sub
     ''' <summary>On an employee list, opens the focused employee's class history.</summary>
     Private Sub DrillDown()
-        rptMaster = PayrollFactory.Instance.GetReport(0)
+        rptMaster = PayrollFactory.Instance.GetReport(MasterEnum.Employee)
         Dim employee As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
         If employee Is Nothing OrElse Not employee.Table.Columns.Contains("EmpID") Then Return
         Dim f As New frmEmployeeClassDetails(CInt(employee("EmpID")), CStr(employee("Employee")))
@@ -131,22 +131,22 @@ Partial Friend Class BaseMasterReports
         lblTitle.Text = NavDeductions.Caption
     End Sub
     ''' <summary>
-    ''' The employee links ask for report 0, the same report the window loads when it opens.
+    ''' The employee links ask for the employee report, the same report the window loads when it opens.
     ''' </summary>
     Private Sub NavEmployee_LinkClicked(ByVal sender As System.Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavEmployee.LinkClicked
-        rptMaster = PayrollFactory.Instance.GetReport(0)
+        rptMaster = PayrollFactory.Instance.GetReport(MasterEnum.Employee)
         grd.DataSource = rptMaster.GetReport()
         lblTitle.Text = NavEmployee.Caption
     End Sub
 
     Private Sub NavEmpClass_LinkClicked(ByVal sender As System.Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavEmpClass.LinkClicked
-        rptMaster = PayrollFactory.Instance.GetReport(0)
+        rptMaster = PayrollFactory.Instance.GetReport(MasterEnum.Employee)
         grd.DataSource = rptMaster.GetReport()
         lblTitle.Text = NavEmpClass.Caption
     End Sub
 
     Private Sub NavEmpLoan_LinkClicked(ByVal sender As System.Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs)
-        rptMaster = PayrollFactory.Instance.GetReport(0)
+        rptMaster = PayrollFactory.Instance.GetReport(MasterEnum.Employee)
         grd.DataSource = rptMaster.GetReport()
         lblTitle.Text = Me.NavGroupEmployeeDetails.Caption
     End Sub

@@ -1,6 +1,6 @@
 ''' <summary>
-''' The payroll master lists the master-list window can show (PayrollFactory.GetReport). Employee is
-''' 0: the window's employee links ask for report 0.
+''' The payroll master lists the master-list window can show (PayrollFactory.GetReport). The
+''' window's employee links ask for Employee.
 ''' </summary>
 Public Enum MasterEnum
     Employee = 0
