@@ -105,7 +105,7 @@ Imports DRADEREL
         Dim irc As Integer = GetRecordCount(countsql)
         If irc = 0 Then
             sb.Append(vbCrLf & "<div >" & vbCrLf)
-            sb.Append(vbCrLf & "<table style=""width:100%"" ><tr><td style=""width:100px"">&nbsp;</td><td style=""width:217px"">Opening</td><td align=""right"" style=""width:100px"">" & FormatNumber(sales.Items.Qty, 2, , 0, 0) & "</td></tr>" & vbCrLf)
+            sb.Append(vbCrLf & "<table style=""width:100%"" ><tr><td style=""width:100px"">&nbsp;</td><td style=""width:217px"">Opening</td><td align=""right"" style=""width:100px"">" & FormatNumber(sales.Items.Qty, 2, , TriState.False, TriState.False) & "</td></tr>" & vbCrLf)
 
             Dim remain As Double = sales.Items.Qty
             Dim pendingCaption As String
@@ -132,7 +132,7 @@ Imports DRADEREL
                         remain -= qty
                         sb.Append(vbCrLf & " <table  style=""width:100%"" >")
                         sb.Append("<tr><td style=""width: 100px;"">")
-                        sb.Append(tv.VoucherDate.ToString("dd MMM yyyy") & "</td><td style=""width: 217px;"">" & ta.Name & "</td><td style=""width: 100px;"" align=""right"">" & FormatNumber(qty, 2, , 0, 0) & "</td></tr>" & vbCrLf)
+                        sb.Append(tv.VoucherDate.ToString("dd MMM yyyy") & "</td><td style=""width: 217px;"">" & ta.Name & "</td><td style=""width: 100px;"" align=""right"">" & FormatNumber(qty, 2, , TriState.False, TriState.False) & "</td></tr>" & vbCrLf)
                         sb.Append("</table>" & vbCrLf)
 
                     End If
@@ -364,7 +364,7 @@ Imports DRADEREL
                 sb.Append("<tr><td>Sales Invoice</td>")
                 sb.Append(" <td width=20>" & formOwnedVouchersID & "</td>")
                 sb.Append("  <td align=center>" & formOwnedVoucherDate.ToString("dd-MMM-yyyy") & "</td>")
-                sb.Append(" <td align=right " & formatnumber(formOwnedVouchersID, 2, , 0, 0))
+                sb.Append(" <td align=right " & formatnumber(formOwnedVouchersID, 2, , TriState.False, TriState.False))
                 sb.Append(" </td>")
                 sb.Append("</tr>")
             End If
