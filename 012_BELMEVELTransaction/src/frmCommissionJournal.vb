@@ -747,8 +747,8 @@ Public Class frmCommissionJournal
 #Region " Controls "
 
 
-#Region " cboPaymentAccount_KeyDown "
-    Private Sub cboPaymentAccount_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboExpenseLedger.KeyDown
+#Region " cboExpenseLedger_KeyDown "
+    Private Sub cboExpenseLedger_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboExpenseLedger.KeyDown
         EnterTabHandler(e)
     End Sub
 #End Region
