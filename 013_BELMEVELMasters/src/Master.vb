@@ -583,243 +583,99 @@ Public Class MasterXML
     ''' connected.
     ''' </summary>
     Private Function AllBrand() As String
-        Dim XML As String
-        Dim H1 As eHierarchy
-        XML = String.Empty
-        H1 = New eHierarchy(Nothing, CompanyConnect.Company)
-        XML = H1.ExportAllBrand()
-
-        Return XML
+        Return New eHierarchy(Nothing, CompanyConnect.Company).ExportAllBrand()
     End Function
 
     Private Function AllManufacturer() As String
-        Dim XML As String
-        Dim H1 As eHierarchy
-        XML = String.Empty
-        H1 = New eHierarchy(Nothing, CompanyConnect.Company)
-        XML = H1.ExportAllManufacturer()
-
-        Return XML
+        Return New eHierarchy(Nothing, CompanyConnect.Company).ExportAllManufacturer()
     End Function
 
     Private Function AllWarranty() As String
-        Dim XML As String
-        Dim H1 As eHierarchy
-        XML = String.Empty
-        H1 = New eHierarchy(Nothing, CompanyConnect.Company)
-        XML = H1.ExportAllWarranty()
-
-        Return XML
+        Return New eHierarchy(Nothing, CompanyConnect.Company).ExportAllWarranty()
     End Function
 
     Private Function AllTender() As String
-        Dim XML As String
-        Dim H1 As eHierarchy
-        XML = String.Empty
-        H1 = New eHierarchy(Nothing, CompanyConnect.Company)
-        XML = H1.ExportAllTender()
-
-        Return XML
+        Return New eHierarchy(Nothing, CompanyConnect.Company).ExportAllTender()
     End Function
 
 
     Private Function AllUnitOfMeasure() As String
-        Dim XML As String
-        Dim H1 As eHierarchy
-        XML = String.Empty
-        H1 = New eHierarchy(Nothing, CompanyConnect.Company)
-        XML = H1.ExportAllUnitOfMeasure()
-
-        Return XML
+        Return New eHierarchy(Nothing, CompanyConnect.Company).ExportAllUnitOfMeasure()
     End Function
 
     Private Function AllCurrency() As String
-        Dim XML As String
-        Dim H1 As eHierarchy
-        XML = String.Empty
-        H1 = New eHierarchy(Nothing, CompanyConnect.Company)
-        XML = H1.ExportAllCurrency()
-
-        Return XML
+        Return New eHierarchy(Nothing, CompanyConnect.Company).ExportAllCurrency()
     End Function
 
     Private Function AllCostCategory() As String
-        Dim XML As String
-        Dim H1 As eHierarchy
-        XML = String.Empty
-        H1 = New eHierarchy(Nothing, CompanyConnect.Company)
-        XML = H1.ExportAllCostCategory()
-
-        Return XML
+        Return New eHierarchy(Nothing, CompanyConnect.Company).ExportAllCostCategory()
     End Function
 
     Private Function AllCostCentre() As String
-        Dim XML As String
-        Dim H1 As eHierarchy
-        XML = String.Empty
-        H1 = New eHierarchy(Nothing, CompanyConnect.Company)
-        XML = H1.ExportAllCostCentre()
-
-        Return XML
+        Return New eHierarchy(Nothing, CompanyConnect.Company).ExportAllCostCentre()
     End Function
 
     Private Function AllCostCentreClass() As String
-        Dim XML As String
-        Dim H1 As eHierarchy
-        XML = String.Empty
-        H1 = New eHierarchy(Nothing, CompanyConnect.Company)
-        XML = H1.ExportAllCostCentreClass()
-
-        Return XML
+        Return New eHierarchy(Nothing, CompanyConnect.Company).ExportAllCostCentreClass()
     End Function
 
     Private Function AllGroup() As String
-        Dim XML As String
-        Dim H1 As eHierarchy
-        XML = String.Empty
-        H1 = New eHierarchy(Nothing, CompanyConnect.Company)
-        XML = H1.ExportAllGroup()
-
-        Return XML
+        Return New eHierarchy(Nothing, CompanyConnect.Company).ExportAllGroup()
     End Function
 
     Private Function AllGodown() As String
-        Dim XML As String
-        Dim H1 As eHierarchy
-        XML = String.Empty
-        H1 = New eHierarchy(Nothing, CompanyConnect.Company)
-        XML = H1.ExportAllGodown()
-
-        Return XML
+        Return New eHierarchy(Nothing, CompanyConnect.Company).ExportAllGodown()
     End Function
 
     Private Function AllPriceLevel() As String
-        Dim XML As String
-        Dim H1 As eHierarchy
-        XML = String.Empty
-        H1 = New eHierarchy(Nothing, CompanyConnect.Company)
-        XML = H1.ExportAllPriceLevel()
-
-        Return XML
+        Return New eHierarchy(Nothing, CompanyConnect.Company).ExportAllPriceLevel()
     End Function
 
     Private Function AllLedger() As String
-        Dim XML As String
-        Dim H1 As eHierarchy
-        XML = String.Empty
-        H1 = New eHierarchy(Nothing, CompanyConnect.Company)
-        XML = H1.ExportAllLedger()
-
-        Return XML
+        Return New eHierarchy(Nothing, CompanyConnect.Company).ExportAllLedger()
     End Function
 
     Private Function AllStockCategory() As String
-        Dim XML As String
-        Dim H1 As eHierarchy
-        XML = String.Empty
-        H1 = New eHierarchy(Nothing, CompanyConnect.Company)
-        XML = H1.ExportAllStockCategory()
-
-        Return XML
+        Return New eHierarchy(Nothing, CompanyConnect.Company).ExportAllStockCategory()
     End Function
 
     Private Function AllStockGroup() As String
-        Dim XML As String
-        Dim H1 As eHierarchy
-        XML = String.Empty
-        H1 = New eHierarchy(Nothing, CompanyConnect.Company)
-        XML = H1.ExportAllStockGroup()
-
-        Return XML
+        Return New eHierarchy(Nothing, CompanyConnect.Company).ExportAllStockGroup()
     End Function
     Private Function AllExciseTypeOfDuty() As String
-        Dim XML As String
-        Dim H1 As eHierarchy
-        XML = String.Empty
-        H1 = New eHierarchy(Nothing, CompanyConnect.Company)
-        XML = H1.ExportAllExciseTypeOfDuty()
-
-        Return XML
+        Return New eHierarchy(Nothing, CompanyConnect.Company).ExportAllExciseTypeOfDuty()
     End Function
 
     Private Function AllStockItems() As String
-        Dim XML As String
-        Dim H1 As eHierarchy
-        XML = String.Empty
-        H1 = New eHierarchy(Nothing, CompanyConnect.Company)
-        XML = H1.ExportAllStockItem()
-
-        Return XML
+        Return New eHierarchy(Nothing, CompanyConnect.Company).ExportAllStockItem()
     End Function
 
     Private Function AllItemAttribute() As String
-        Dim XML As String
-        Dim H1 As eHierarchy
-        XML = String.Empty
-        H1 = New eHierarchy(Nothing, CompanyConnect.Company)
-        XML = H1.ExportAllItemAttribute()
-
-        Return XML
+        Return New eHierarchy(Nothing, CompanyConnect.Company).ExportAllItemAttribute()
     End Function
 
     Private Function AllVoucherTypes() As String
-        Dim XML As String
-        Dim H1 As eHierarchy
-        XML = String.Empty
-        H1 = New eHierarchy(Nothing, CompanyConnect.Company)
-        XML = H1.ExportAllVoucherType()
-
-        Return XML
+        Return New eHierarchy(Nothing, CompanyConnect.Company).ExportAllVoucherType()
     End Function
 
     Private Function AllBudget() As String
-        Dim XML As String
-        Dim H1 As eHierarchy
-        XML = String.Empty
-        H1 = New eHierarchy(Nothing, CompanyConnect.Company)
-        XML = H1.ExportAllBudget()
-
-        Return XML
+        Return New eHierarchy(Nothing, CompanyConnect.Company).ExportAllBudget()
     End Function
 
     Private Function AllScenario() As String
-        Dim XML As String
-        Dim H1 As eHierarchy
-        XML = String.Empty
-        H1 = New eHierarchy(Nothing, CompanyConnect.Company)
-        XML = H1.ExportAllScenario()
-
-        Return XML
+        Return New eHierarchy(Nothing, CompanyConnect.Company).ExportAllScenario()
     End Function
 
     Private Function AllState() As String
-        Dim XML As String
-        Dim H1 As eHierarchy
-        XML = String.Empty
-        H1 = New eHierarchy(Nothing, CompanyConnect.Company)
-        XML = H1.ExportAllState()
-
-        Return XML
+        Return New eHierarchy(Nothing, CompanyConnect.Company).ExportAllState()
     End Function
 
     Private Function AllTaxClassification() As String
-        Dim XML As String
-        Dim H1 As eHierarchy
-        XML = String.Empty
-        H1 = New eHierarchy(Nothing, CompanyConnect.Company)
-        XML = H1.ExportAllTaxClassification()
-
-        Return XML
+        Return New eHierarchy(Nothing, CompanyConnect.Company).ExportAllTaxClassification()
     End Function
 
     Private Function AllServiceCategory() As String
-        Dim XML As String
-        Dim H1 As eHierarchy
-        XML = String.Empty
-        H1 = New eHierarchy(Nothing, CompanyConnect.Company)
-        XML = H1.ExportAllServiceCategory()
-
-        Return XML
+        Return New eHierarchy(Nothing, CompanyConnect.Company).ExportAllServiceCategory()
     End Function
 
 #End Region
