@@ -233,13 +233,10 @@ Partial Friend Class frmServiceTaxBillwiseDetails
     End Sub
 
     Private Function GetValueFromGridListControl(ByVal m_Field As String) As String
-        Dim m_Value As String
-        m_Value = ""
         ' Returns Nothing, not an empty string, so callers that Trim or UCase the result must
         ' accept Nothing.
         If Me.grd.Item(Me.grd.CurrentCellRowIndex, 1).CellValue Is Nothing OrElse IsDBNull(Me.grd.Item(Me.grd.CurrentCellRowIndex, 1).CellValue) Then Return Nothing
-        m_Value = Me.grd.CurrentRowItem.List.Text
-        Return m_Value
+        Return Me.grd.CurrentRowItem.List.Text
     End Function
 
     Private Sub GridLoad()
